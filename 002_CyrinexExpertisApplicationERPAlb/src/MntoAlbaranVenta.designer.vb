@@ -1,0 +1,77 @@
+Partial Public Class MntoAlbaranVenta
+
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+    Public WithEvents ULblVendedor As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+
+    Public WithEvents FraAlbaran As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents lblObra As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents AdvObra As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Public WithEvents ULblDescCliente As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Public WithEvents LblDireccion As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents TxtDireccion As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents TxtPoblacion As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents LblRazonSocial As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents TxtRazonSocial As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents TxtProvincia As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents TxtCodPostal As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents LblCliente As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents AdvIDCliente As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Public WithEvents LblIDAlbaran As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents CntNAlbaran As Cyrinex.Expertis.Engine.UI.CounterTextBox
+    Public WithEvents LblFechaAlbaran As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents ClbFechaAlbaran As Cyrinex.Expertis.Engine.UI.CalendarBox
+    Public WithEvents LblPedido As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents TxtPedido As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents txtPais As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents lblCIF As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtCIF As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents FraTipoAlbaran As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents FraCliente As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents ulAbreviaturaMoneda As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Public WithEvents PnlCondEconomicas As System.Windows.Forms.Panel
+    Public WithEvents FrmValorAlb As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents FrmCondicEcon As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents TabPageAnotaciones As Janus.Windows.UI.Tab.UITabPage
+    Public WithEvents TxtTextoAlbaran As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents FraGastos As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents AdvFacturaOtros As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Public WithEvents AdvFacturaDespacho As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Public WithEvents AdvFacturaPortes As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Public WithEvents ULblFacturaOtros As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Public WithEvents UlblFacturaPortes As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Public WithEvents UlblFacturaDespacho As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Public WithEvents LblOtros As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents LblDespacho As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents LblPortes As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents lblPuertoAeropuerto As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtPuertoAeropuerto As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents PnlRiesgo As System.Windows.Forms.PictureBox
+    Public WithEvents ToolTipMensajes As System.Windows.Forms.ToolTip
+    Public WithEvents txtDniConductor As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents lblDniConducror As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtConductor As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents lblConductor As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents cmbDetalles As Cyrinex.Expertis.Engine.UI.ComboBox
+    Public WithEvents txtMatricula As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents lblMatricula As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents lblEmpresa As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtCifTransp As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents lblCifTransp As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtEmpresa As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents FrmCentros As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents FrmDAA As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents lblDAA As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtDAA As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents lblEmpresaDAA As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents lblARC As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtARC As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents FwiEmpresaDAA As Cyrinex.Expertis.Engine.UI.ComboBox
+    Public WithEvents FrmNotaTransporte As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents lblNotaTransportista As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents txtNotaTransportista As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents FwiEmpresaNotaTransporte As Cyrinex.Expertis.Engine.UI.ComboBox
+    Public WithEvents lblEmpresaNotaTransporte As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents TxtPrecinto As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents LblPrecinto As Cyrinex.Expertis.Engine.UI.Label
+End Class

@@ -1,0 +1,72 @@
+Partial Public Class MntoAlquiler
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+    Friend WithEvents lblUDMedida As Cyrinex.Expertis.Engine.UI.Label
+	Friend WithEvents lblQPrev As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblCodTrabajo As Cyrinex.Expertis.Engine.UI.Label
+    
+    Friend WithEvents cbxIDUDMedida As Cyrinex.Expertis.Engine.UI.ComboBox
+	Friend WithEvents txtQPrev As Cyrinex.Expertis.Engine.UI.NumericTextBox
+	Friend WithEvents txtCodTrabajo As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents pnlGridTrabajo As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents GridTrabajos As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents pnlConfigVerTrabajos As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents lblVerTrabajos As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents pnlVerTrabajosGrid As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents txtDescTrabajoGrid As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblTrabajoGrid As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtTrabajoGrid As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents pnlCliente As System.Windows.Forms.Panel
+    Friend WithEvents txtCifClienteOT As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblClienteOT As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ulDescClienteOT As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Friend WithEvents AdvClienteOT As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Friend WithEvents lblCIFClienteOT As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents TabPageArticulos As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents FraPortesArticulos As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents pnlFillPortesArticulos As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents Panel8 As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents lblCondicionesEspPortesBloq As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents pnlLeftPortesArticulos As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents chkPortesEspRetornosBloq As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents chkPortesEspSalidasBloq As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents lblPortesEspSalidasBloq As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblPortesEspRetornosBloq As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents TabPageHitos As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GridVencimientos As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents pnlTotalesHitos As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents lblTotalVtoA As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtTotalVtoA As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblTotalA As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtTotalA As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents pnlConfigVerHitos As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents lblVerHitos As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents pnlVerHitos As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents txtDescTrabajoHitos As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblTrabajoHitos As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtTrabajoHitos As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents TabPagePersonal As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents pnlConfigVerOperarios As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents lblVerOperarios As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents pnlVerOperarios As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents txtDescTrabajoOperarios As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblTrabajoOperarios As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtTrabajoOperarios As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents chkFianzaContabilizada As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents chkFianzaCompensada As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents lblFechaContabilizacion As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cbxFechaContabilizacion As Cyrinex.Expertis.Engine.UI.CalendarBox
+    Friend WithEvents lblFianza As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtFianza As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents txtDtoClienteTrabajo As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents txtDireccionTrabajo As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtPoblacionClienteTrabajo As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtCPClienteTrabajo As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtProvinciaTrabajoCliente As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtTextoContacto As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblTipoActividad As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDescActividad As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtTipoActividad As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblAsterisco As Cyrinex.Expertis.Engine.UI.Label
+
+End Class

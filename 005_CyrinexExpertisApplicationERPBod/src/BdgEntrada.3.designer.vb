@@ -1,0 +1,64 @@
+Partial Public Class BdgEntrada
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+    Friend WithEvents jsgAnalisis As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents fwiIDAnalisis As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents UiTabPage3 As Janus.Windows.UI.Tab.UITabPage
+    Public WithEvents ntxtPeso As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Public WithEvents lblPeso As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents lblTipoRecogida As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents cmbTipoRecogida As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents chkAlbaranOrigen As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents dateFechaAlbaranOrigen As Cyrinex.Expertis.Engine.UI.CalendarBox
+    Friend WithEvents lblFechaAlbOrigen As System.Windows.Forms.Label
+    Friend WithEvents txtPesoOrigen As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblPesoOrigen As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblSuAlbaran As System.Windows.Forms.Label
+    Friend WithEvents txtAlbaranOrigen As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblMatricula As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtMatricula As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents DescExplotador As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Friend WithEvents advIDExplotadorFincas As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Friend WithEvents lblExplotador As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents chkPorExplotador As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents fwiIDCartillista As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Friend WithEvents chkCartillista As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents TimeCheck As System.Windows.Forms.Timer
+    Friend WithEvents PicStatusConnection As System.Windows.Forms.PictureBox
+    Friend WithEvents ImgStatusConnection As System.Windows.Forms.ImageList
+    Friend WithEvents BgWorkStatus As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ToolStatus As System.Windows.Forms.ToolTip
+    Public WithEvents UiTabPage4 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GridFacturacion As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents chkGestionmanual As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents frameCoste As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents frameAlbaranEnOrigen As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents frameNEntrada As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents frameDatosProveedor As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents frameDatosFinca As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents frameTransporte As Cyrinex.Expertis.Engine.UI.Frame
+    Public WithEvents framePesaje As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents frameCuadrilla As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents frameFacturacion As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents txtEstado As Cyrinex.Expertis.Engine.UI.TextBox
+    Public WithEvents ntxtDestrio As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Public WithEvents lblDestrio As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents btnDestrio As Cyrinex.Expertis.Engine.UI.Button
+
+    Friend WithEvents UiTabPageAgricultura As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents frameAgricultura As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents Label3 As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents lblIDDestinoProducto As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents cmbIDDestinoProducto As Cyrinex.Expertis.Engine.UI.ComboBox
+    Public WithEvents lblIDCategoriaProducto As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents cmbIDCategoriaProducto As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents ulblDescCartillistaConsejeria As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Friend WithEvents lblCartillistaConsejeria As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents AdvIDCartillistaConsejeria As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Friend WithEvents AdvIDCliente As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Friend WithEvents ulblDescCliente As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Friend WithEvents lblCliente As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents chkVenta As Cyrinex.Expertis.Engine.UI.CheckBox
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Grid screen for BdgFormatoEnvase; IDUDEnvase is searched in UdMedida by IDUDMedida.
+''' </summary>
+Public Class BdgMntoFormatoEnvase
+
+End Class

@@ -1,0 +1,78 @@
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine
+Imports Janus.Windows.GridEX
+Imports Cyrinex.Expertis.Engine.BE
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class BdgVariedad
+    Inherits Cyrinex.Expertis.Engine.UI.GridMnto
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BdgVariedad))
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.suspendlayout()
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Toolbar
+        '
+        Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+        '
+        'MenuBar
+        '
+        Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+        Me.MenuBar.Size = New System.Drawing.Size(704, 26)
+        '
+        'MainPanel
+        '
+        Me.MainPanel.Size = New System.Drawing.Size(456, 421)
+        '
+        'Grid
+        '
+        Me.Grid.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDTarifaT", "BdgTarifa", "IDTarifa"), New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDTarifaB", "BdgTarifa", "IDTarifa")})
+        Me.Grid.ColumnAutoResize = False
+        Grid_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+        Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
+        Me.Grid.EntityName = "BdgVariedad"
+        Me.Grid.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Grid.Size = New System.Drawing.Size(456, 421)
+        Me.Grid.ViewName = "tbBdgVariedad"
+        '
+        'BdgVariedad
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(704, 509)
+        Me.EntityName = "BdgVariedad"
+        Me.Name = "BdgVariedad"
+        Me.NavigationFields = "IDVariedad"
+        Me.ViewName = "tbBdgVariedad"
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ResumeLayout(False)
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,98 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmFechaBorradoCierre
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Panel1 As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents BtnCancelar As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents lblFechaCierre As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cbxFechaCierre As Cyrinex.Expertis.Engine.UI.CalendarBox
+    Friend WithEvents cmbCancelar As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents cmbAceptar As Cyrinex.Expertis.Engine.UI.Button
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lblFechaCierre = New Cyrinex.Expertis.Engine.UI.Label
+        Me.cbxFechaCierre = New Cyrinex.Expertis.Engine.UI.CalendarBox
+        Me.Panel1 = New Cyrinex.Expertis.Engine.UI.Panel
+        Me.cmbCancelar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.cmbAceptar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblFechaCierre
+        '
+        Me.lblFechaCierre.Location = New System.Drawing.Point(24, 16)
+        Me.lblFechaCierre.Name = "lblFechaCierre"
+        Me.lblFechaCierre.Size = New System.Drawing.Size(222, 17)
+        Me.lblFechaCierre.TabIndex = 0
+        Me.lblFechaCierre.Text = "Seleccione la fecha del Cierre a borrar"
+        '
+        'cbxFechaCierre
+        '
+        Me.cbxFechaCierre.Location = New System.Drawing.Point(56, 48)
+        Me.cbxFechaCierre.Name = "cbxFechaCierre"
+        Me.cbxFechaCierre.Size = New System.Drawing.Size(112, 21)
+        Me.cbxFechaCierre.TabIndex = 0
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.cmbCancelar)
+        Me.Panel1.Controls.Add(Me.cmbAceptar)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel1.Location = New System.Drawing.Point(0, 86)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(264, 48)
+        Me.Panel1.TabIndex = 4
+        '
+        'cmbCancelar
+        '
+        Me.cmbCancelar.Location = New System.Drawing.Point(140, 8)
+        Me.cmbCancelar.Name = "cmbCancelar"
+        Me.cmbCancelar.Size = New System.Drawing.Size(88, 32)
+        Me.cmbCancelar.TabIndex = 2
+        Me.cmbCancelar.Text = "Cancelar"
+        '
+        'cmbAceptar
+        '
+        Me.cmbAceptar.Location = New System.Drawing.Point(36, 8)
+        Me.cmbAceptar.Name = "cmbAceptar"
+        Me.cmbAceptar.Size = New System.Drawing.Size(88, 32)
+        Me.cmbAceptar.TabIndex = 1
+        Me.cmbAceptar.Text = "Aceptar"
+        '
+        'frmFechaCierre
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(264, 134)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.cbxFechaCierre)
+        Me.Controls.Add(Me.lblFechaCierre)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmFechaCierre"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Fecha del Cierre a borrar"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Normal
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

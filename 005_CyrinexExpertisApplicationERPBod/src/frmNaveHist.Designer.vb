@@ -1,0 +1,139 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmNaveHist
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Grid1 As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents ulbDescNave As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+    Friend WithEvents btnOk As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents FraMain As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents pnlBottom As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents pnlTop As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents btnCancel As Cyrinex.Expertis.Engine.UI.Button
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim Grid1_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmNaveHist))
+        Me.Grid1 = New Cyrinex.Expertis.Engine.UI.Grid
+        Me.ulbDescNave = New Cyrinex.Expertis.Engine.UI.UnderLineLabel
+        Me.btnOk = New Cyrinex.Expertis.Engine.UI.Button
+        Me.btnCancel = New Cyrinex.Expertis.Engine.UI.Button
+        Me.pnlBottom = New Cyrinex.Expertis.Engine.UI.Panel
+        Me.FraMain = New Cyrinex.Expertis.Engine.UI.Frame
+        Me.pnlTop = New Cyrinex.Expertis.Engine.UI.Panel
+        CType(Me.Grid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlBottom.suspendlayout()
+        Me.FraMain.SuspendLayout()
+        Me.pnlTop.suspendlayout()
+        Me.SuspendLayout()
+        '
+        'Grid1
+        '
+        Me.Grid1.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False
+        Me.Grid1.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
+        Grid1_DesignTimeLayout.LayoutString = resources.GetString("Grid1_DesignTimeLayout.LayoutString")
+        Me.Grid1.DesignTimeLayout = Grid1_DesignTimeLayout
+        Me.Grid1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Grid1.EnterKeyBehavior = Janus.Windows.GridEX.EnterKeyBehavior.NextCell
+        Me.Grid1.EntityName = "BdgNaveHist"
+        Me.Grid1.Location = New System.Drawing.Point(3, 53)
+        Me.Grid1.Name = "Grid1"
+        Me.Grid1.PrimaryDataFields = "IDNave"
+        Me.Grid1.SecondaryDataFields = "IDNave"
+        Me.Grid1.Size = New System.Drawing.Size(481, 202)
+        Me.Grid1.TabIndex = 0
+        Me.Grid1.UpdateMode = Janus.Windows.GridEX.UpdateMode.CellUpdate
+        Me.Grid1.ViewName = "tbBdgNaveHist"
+        '
+        'ulbDescNave
+        '
+        Me.TryDataBinding(Me.ulbDescNave, New System.Windows.Forms.Binding("Text", Me, "DescNave", True))
+        Me.ulbDescNave.Location = New System.Drawing.Point(9, 4)
+        Me.ulbDescNave.Name = "ulbDescNave"
+        Me.ulbDescNave.Size = New System.Drawing.Size(459, 23)
+        Me.ulbDescNave.TabIndex = 1
+        '
+        'btnOk
+        '
+        Me.btnOk.Location = New System.Drawing.Point(103, 14)
+        Me.btnOk.Name = "btnOk"
+        Me.btnOk.Size = New System.Drawing.Size(112, 32)
+        Me.btnOk.TabIndex = 2
+        Me.btnOk.Text = "Aceptar"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.Location = New System.Drawing.Point(271, 14)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(112, 32)
+        Me.btnCancel.TabIndex = 3
+        Me.btnCancel.Text = "Cancelar"
+        '
+        'pnlBottom
+        '
+        Me.pnlBottom.Controls.Add(Me.btnOk)
+        Me.pnlBottom.Controls.Add(Me.btnCancel)
+        Me.pnlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.pnlBottom.Location = New System.Drawing.Point(0, 258)
+        Me.pnlBottom.Name = "pnlBottom"
+        Me.pnlBottom.Size = New System.Drawing.Size(487, 56)
+        Me.pnlBottom.TabIndex = 4
+        '
+        'FraMain
+        '
+        Me.FraMain.Controls.Add(Me.Grid1)
+        Me.FraMain.Controls.Add(Me.pnlTop)
+        Me.FraMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FraMain.Location = New System.Drawing.Point(0, 0)
+        Me.FraMain.Name = "FraMain"
+        Me.FraMain.Size = New System.Drawing.Size(487, 258)
+        Me.FraMain.TabIndex = 5
+        Me.FraMain.TabStop = False
+        '
+        'pnlTop
+        '
+        Me.pnlTop.Controls.Add(Me.ulbDescNave)
+        Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlTop.Location = New System.Drawing.Point(3, 17)
+        Me.pnlTop.Name = "pnlTop"
+        Me.pnlTop.Size = New System.Drawing.Size(481, 36)
+        Me.pnlTop.TabIndex = 2
+        '
+        'frmNaveHist
+        '
+        Me.AcceptButton = Me.btnOk
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.CancelButton = Me.btnCancel
+        Me.ClientSize = New System.Drawing.Size(487, 314)
+        Me.Controls.Add(Me.FraMain)
+        Me.Controls.Add(Me.pnlBottom)
+        Me.EntityName = "BdgNave"
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "frmNaveHist"
+        Me.ViewName = "tbBdgNave"
+        CType(Me.Grid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlBottom.ResumeLayout(False)
+        Me.FraMain.ResumeLayout(False)
+        Me.pnlTop.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

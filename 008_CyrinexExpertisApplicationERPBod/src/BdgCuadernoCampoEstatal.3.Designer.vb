@@ -1,0 +1,4 @@
+Partial Public Class BdgCuadernoCampoEstatal
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+End Class

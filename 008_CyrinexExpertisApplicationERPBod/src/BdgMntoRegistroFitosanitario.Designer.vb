@@ -1,0 +1,73 @@
+Partial Class BdgMntoRegistroFitosanitario
+  Inherits Cyrinex.Expertis.Engine.UI.GridMnto
+
+#Region " Windows Form Designer generated code "
+
+  'Form overrides dispose to clean up the component list.
+  Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+    If disposing Then
+      If Not (components Is Nothing) Then
+        components.Dispose()
+      End If
+    End If
+    MyBase.Dispose(disposing)
+  End Sub
+
+  'Required by the Windows Form Designer
+  Private components As System.ComponentModel.IContainer
+
+  'NOTE: The following procedure is required by the Windows Form Designer
+  'It can be modified using the Windows Form Designer.  
+  'Do not modify it using the code editor.
+  <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+    Dim Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BdgMntoRegistroFitosanitario))
+    CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+    CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+    CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.MainPanel.suspendlayout()
+    CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.SuspendLayout()
+    '
+    'Toolbar
+    '
+    Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+    '
+    'MenuBar
+    '
+    Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+    Me.MenuBar.Size = New System.Drawing.Size(704, 26)
+    '
+    'MainPanel
+    '
+    Me.MainPanel.Size = New System.Drawing.Size(456, 421)
+    '
+    'Grid
+    '
+    Me.Grid.ColumnAutoResize = False
+    Grid_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+    Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
+    Me.Grid.EntityName = "BdgRegistroFitosanitario"
+    Me.Grid.Size = New System.Drawing.Size(456, 421)
+    Me.Grid.ViewName = "tbBdgMaestroRegistroFitosanitario"
+    '
+    'BdgMntoRegistroFitosanitario
+    '
+    Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+    Me.ClientSize = New System.Drawing.Size(704, 509)
+    Me.EntityName = "BdgRegistroFitosanitario"
+    Me.Name = "BdgMntoRegistroFitosanitario"
+    Me.NavigationFields = "IDRegistroFitosanitario"
+    Me.ViewName = "tbBdgMaestroRegistroFitosanitario"
+    CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+    CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+    CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.MainPanel.ResumeLayout(False)
+    CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.ResumeLayout(False)
+
+  End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,75 @@
+Option Compare Text
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmBdgMaestroProblematicaFitosanitaria
+    Inherits Cyrinex.Expertis.Engine.UI.GridMnto
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'Se requiere el método Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim GridEXLayout1 As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmBdgMaestroProblematicaFitosanitaria))
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.suspendlayout()
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Toolbar
+        '
+        Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+        '
+        'MenuBar
+        '
+        Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+        Me.MenuBar.Size = New System.Drawing.Size(687, 26)
+        '
+        'MainPanel
+        '
+        Me.MainPanel.Size = New System.Drawing.Size(439, 427)
+        '
+        'Grid
+        '
+        GridEXLayout1.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+        Me.Grid.DesignTimeLayout = GridEXLayout1
+        Me.Grid.EntityName = "BdgMaestroProblematicaFitosanitaria"
+        Me.Grid.PrimaryDataFields = "IDProblematicaFitosanitaria"
+        Me.Grid.SecondaryDataFields = "IDProblematicaFitosanitaria"
+        Me.Grid.Size = New System.Drawing.Size(439, 427)
+        '
+        'FrmBdgMaestroProblematicaFitosanitaria
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(687, 515)
+        Me.EntityName = "BdgMaestroProblematicaFitosanitaria"
+        Me.Name = "FrmBdgMaestroProblematicaFitosanitaria"
+        Me.Text = "FrmBdgMaestroProblematicaFitosanitaria"
+        Me.NavigationFields = "IDProblematicaFitosanitaria"
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.resumelayout(False)
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

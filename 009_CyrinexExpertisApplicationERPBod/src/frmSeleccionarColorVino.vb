@@ -1,0 +1,38 @@
+Option Compare Text
+
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.UI
+
+''' <summary>
+''' Modal picker; read IDColorVino only after ShowDialog returns OK, since Cancel leaves it
+''' unchanged.
+''' </summary>
+Public Class frmSeleccionarColorVino
+
+    Protected mIDColorVino As String
+    Public Property IDColorVino() As String
+        Get
+            Return mIDColorVino
+        End Get
+        Set(ByVal Value As String)
+            mIDColorVino = Value
+        End Set
+    End Property
+
+    Protected Overridable Sub cmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAceptar.Click
+
+        ' An empty selection only warns; the dialog stays open and the stored code keeps its
+        ' previous value.
+        If [Global].Length(AdvIDColorVino.Value) > 0 Then
+            mIDColorVino = AdvIDColorVino.Value
+            Me.DialogResult = DialogResult.OK
+        Else
+            ExpertisApp.GenerateMessage("Debe indicar un Color.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        End If
+    End Sub
+
+    Protected Overridable Sub cmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancelar.Click
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+
+End Class

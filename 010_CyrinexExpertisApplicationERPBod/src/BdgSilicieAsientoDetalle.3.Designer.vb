@@ -1,0 +1,76 @@
+Imports Cyrinex.Expertis.Engine.UI
+
+Partial Class BdgSilicieAsientoDetalle
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblDensidad1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtReferenciaProducto1 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblReferenciaProducto1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDescripcionProducto1 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDescripcionProducto1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboUnidadMedida1 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblUnidadMedida1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbCantidad1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblCantidad1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboClave1 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblClave1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblCodigoNC1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblCodigoEpigrafe1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblEpigrafe1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbNumeroEnvases1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblNumeroEnvases1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbCapacidadEnvase1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblCapacidadEnvase1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboTipoEnvaseALC As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblTipoEnvase1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbGradoAcetico1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblGradoAcetico1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbGradoPlatoMedio1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblGradoPlatoMedio1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbKgExtracto1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblKgExtracto1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbPorcentajeExtracto1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblPorcentajeExtracto1 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbCantidadAlcoholPuro1 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblCantidad2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtCodigoNC2 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblCodigoNC2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboCodigoEpigrafe2 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblCodigoEpigrafe2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboEpigrafe2 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblEpigrafe2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblCantidad3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtCodigoNC3 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblCodigoNC3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboCodigoEpigrafe3 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblCodigoEpigrafe3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboEpigrafe3 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblEpigrafe3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblCantidad4 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtCodigoNC4 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblCodigoNC4 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboCodigoEpigrafe4 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblCodigoEpigrafe4 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboEpigrafe4 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblEpigrafe4 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblPoderCalorifico As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbDensidad2 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblDensidad2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtReferenciaProducto2 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblReferenciaProducto2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDescipcionProducto2 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDescripcionProducto2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboUnidadMedida2 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblUnidadMedida2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntbPoderCalorífico As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntbPesoBruto3 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblPesoBruto3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtReferenciaProducto3 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblReferenciaProducto3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDescripcionProducto3 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDescripcionProducto3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboUnidadMedida3 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblUnidadMedida3 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cboDescripcionUnidadVenta3 As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents lblDescripcionUnidadVenta3 As Cyrinex.Expertis.Engine.UI.Label
+End Class

@@ -1,0 +1,75 @@
+Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
+    <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+    Partial Class MntoCuentasPatrimonio
+
+#Region " Código generado por el Diseñador de Windows Forms "
+
+        'Form reemplaza a Dispose para limpiar la lista de componentes.
+        <System.Diagnostics.DebuggerNonUserCode()> _
+        Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then
+                If Not (components Is Nothing) Then
+                    components.Dispose()
+                End If
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        'Requerido por el Diseñador de Windows Forms
+        Private components As System.ComponentModel.IContainer
+
+        'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+        'Se puede modificar usando el Diseñador de Windows Forms.  
+        'No lo modifique con el editor de código.
+        <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+            Dim Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
+            Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MntoCuentasPatrimonio))
+            CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+            CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+            CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+            Me.MainPanel.SuspendLayout()
+            CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+            Me.SuspendLayout()
+            '
+            'Toolbar
+            '
+            Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+            '
+            'MenuBar
+            '
+            Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+            Me.MenuBar.Size = New System.Drawing.Size(544, 26)
+            '
+            'MainPanel
+            '
+            Me.MainPanel.Size = New System.Drawing.Size(512, 253)
+            '
+            'Grid
+            '
+            Me.Grid.ColumnAutoResize = False
+            Grid_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+            Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
+            Me.Grid.EntityName = "CuentasPatrimonio"
+            Me.Grid.Size = New System.Drawing.Size(512, 253)
+            Me.Grid.ViewName = "tbMaestroCuentasPatrimonio"
+            '
+            'MntoCuentasPatrimonio
+            '
+            Me.ClientSize = New System.Drawing.Size(544, 341)
+            Me.EntityName = "CuentasPatrimonio"
+            Me.Name = "MntoCuentasPatrimonio"
+            Me.NavigationFields = "IDCuentaPatrimonio"
+            Me.ViewName = "tbMaestroCuentasPatrimonio"
+            CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+            CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+            CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+            Me.MainPanel.ResumeLayout(False)
+            CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+            Me.ResumeLayout(False)
+
+        End Sub
+
+#End Region
+
+    End Class
+End Namespace

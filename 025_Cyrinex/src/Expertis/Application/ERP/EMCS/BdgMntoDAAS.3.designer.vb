@@ -1,0 +1,70 @@
+Namespace Expertis.Application.ERP.EMCS
+Partial Class BdgMntoDAAS
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+    Friend WithEvents lblTransportista As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblNIFTransportista As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtNIFTransportista As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents GridDetallesTransporte As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents txtPoblacionGarante As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblPoblacionGarante As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtCPGarante As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblCPGarante As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblDireccionGarante As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDireccionGarante As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtGarante As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblGarante As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblSYNOLORGarante As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtSYNOLORGarante As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtNumeroGarante As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblNumGarante As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA01 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA01 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents clbFechaDoc As Cyrinex.Expertis.Engine.UI.CalendarBox
+    Friend WithEvents Label41 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtNumDocumento As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblNumDocumento As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents GrdDAAAlbaranes As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents Button2 As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents btnDescModoTransporte As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents btnDescMotivoCancelacion As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents txtDUA04 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA04 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA03 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA03 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA02 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA02 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA09 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA09 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA08 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA08 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA07 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA07 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA06 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA06 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDUA05 As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDUA05 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Frame3 As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents ChkAutCesionInfAgri As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents chkIndicadorPresentacionDiferida As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents Label2 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents cbxModoTransporteIntra As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents advSYNOLORExpedidor As Cyrinex.Expertis.Engine.UI.AdvSearch
+    Friend WithEvents TabPage1 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TabPage2 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents cmbCodigoAduanaImport As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents cbxTipoExpedidorDocumentoIntra As Cyrinex.Expertis.Engine.UI.ComboBox
+    Friend WithEvents UiTbInterno As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents frmComun As Cyrinex.Expertis.Engine.UI.Frame
+    Friend WithEvents lblARCInterno As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtARCInterno As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents chkTestEMCSInterno As Cyrinex.Expertis.Engine.UI.CheckBox
+    Friend WithEvents txtNDAA As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblNDAAInterno As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblTipoDAAInterno As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblTipoEnvioInterno As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Tab1 As Cyrinex.Expertis.Engine.UI.Tab
+    Friend WithEvents TabPageExpedicion As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents fraOperadorExpedidorInterno As Cyrinex.Expertis.Engine.UI.Frame
+End Class
+End Namespace

@@ -1,0 +1,78 @@
+Imports Cyrinex.Expertis.Engine.UI
+
+Partial Class MntoCategoriaEmpresa
+    Inherits GridMnto
+
+#Region " Windows Form Designer generated code "
+
+    'Descartar las subclases reemplazan a Dispose para limpiar la lista de componentes.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MntoCategoriaEmpresa))
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.suspendlayout()
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Toolbar
+        '
+        Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+        '
+        'MenuBar
+        '
+        Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+        Me.MenuBar.Size = New System.Drawing.Size(973, 26)
+        '
+        'MainPanel
+        '
+        Me.MainPanel.Size = New System.Drawing.Size(725, 285)
+        '
+        'Grid
+        '
+        Me.Grid.ColumnAutoResize = False
+        Me.Grid.DataSource = Nothing
+        Grid_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+        Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
+        Me.Grid.EditorsControlStyle.ButtonAppearance = Janus.Windows.GridEX.ButtonAppearance.Regular
+        Me.Grid.EntityName = "CategoriaEmpresa"
+        Me.Grid.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Grid.Size = New System.Drawing.Size(725, 285)
+        Me.Grid.ViewName = "tbMaestroCategoriaEmpresa"
+        '
+        'MntoCategoriaEmpresa
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(973, 373)
+        Me.EntityName = "CategoriaEmpresa"
+        Me.Name = "MntoCategoriaEmpresa"
+        Me.NavigationFields = "IDCategoriaEmpresa"
+        Me.ViewName = "tbMaestroCategoriaEmpresa"
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ResumeLayout(False)
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,76 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CISearchDocu
+    Inherits Cyrinex.Expertis.Engine.UI.CIMntoBase
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents UsrPanelPpal1 As Cyrinex.Expertis.Application.ERP.GDProgramas.UsrPanelPpal
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento.
+    'Se puede modificar utilizando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+Me.UsrPanelPpal1 = New Cyrinex.Expertis.Application.ERP.GDProgramas.UsrPanelPpal()
+CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+CType(Me.Menubar, System.ComponentModel.ISupportInitialize).BeginInit()
+Me.MainPanel.SuspendLayout()
+Me.MainPanelCIMntoContainer.SuspendLayout()
+Me.SuspendLayout()
+'
+'Toolbar
+'
+Me.Toolbar.Size = New System.Drawing.Size(369, 28)
+'
+'Menubar
+'
+Me.Menubar.Location = New System.Drawing.Point(0, 28)
+'
+'MainPanel
+'
+Me.MainPanel.Controls.Add(Me.UsrPanelPpal1)
+Me.MainPanel.Size = New System.Drawing.Size(672, 368)
+'
+'MainPanelCIMntoContainer
+'
+Me.MainPanelCIMntoContainer.Size = New System.Drawing.Size(672, 368)
+'
+'UsrPanelPpal1
+'
+Me.UsrPanelPpal1.Dock = System.Windows.Forms.DockStyle.Fill
+Me.UsrPanelPpal1.Location = New System.Drawing.Point(0, 0)
+Me.UsrPanelPpal1.Name = "UsrPanelPpal2"
+Me.UsrPanelPpal1.Size = New System.Drawing.Size(672, 368)
+Me.UsrPanelPpal1.TabIndex = 0
+'
+'CISearchDocu
+'
+Me.AllowUpdate = True
+Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+Me.ClientSize = New System.Drawing.Size(680, 456)
+Me.EntityName = "DcmDocumentoRelacion"
+Me.Name = "CISearchDocu"
+Me.Text = "CISearchDocu"
+Me.UseCheck = True
+Me.ViewName = "vFrmGDProgramasSearchDocus"
+CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+CType(Me.Menubar, System.ComponentModel.ISupportInitialize).EndInit()
+Me.MainPanel.ResumeLayout(False)
+Me.MainPanelCIMntoContainer.ResumeLayout(False)
+Me.ResumeLayout(False)
+
+End Sub
+
+End Class

@@ -1,0 +1,87 @@
+Imports Cyrinex.Expertis.Application.ERP.GeneracionFicheros
+Namespace Global.Cyrinex.Lornezo.Application.ERP.GeneracionFicheros
+Partial Public Class FrmFicherosDeclaracionDatos
+    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+
+    Friend WithEvents lblRDIG As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblOII As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblOIC As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblIMI As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblIMC As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents PanelBoton As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents btnCancelar As Cyrinex.Lornezo.Engine.UI.Button
+    Friend WithEvents btnAceptar As Cyrinex.Lornezo.Engine.UI.Button
+    Friend WithEvents lblIM As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblAII As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblAIC As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblAGP As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblRD As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblAI As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblDifDed As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblDedTotal As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblRegApl As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblRI As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblBaseDed As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents ntxtOIGInvBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtOIGCBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel13 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtRDIGBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel14 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel15 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel16 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtOICBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtIMCBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel17 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtOIInvBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtIMBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel19 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtIMInvBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel18 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtAIInvBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel21 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtAICBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel20 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtRDBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel23 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents ntxtDAIBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents Panel22 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel25 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel24 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel29 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel28 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel27 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents Panel26 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents lblDCuota As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents ntxtOIGInvCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtOIGCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtIMCCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtOIInvCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtOICCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtRDIGCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtIMInvCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtAICCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtIMCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtRDCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtDAICuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtAIInvCuota As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtDDiferencia As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtDTotal As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtRI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtAGP As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents lblEntregasIntra As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblTotalEntregasExt As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblOpeInvPas As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblExportaciones As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents Frame1 As Cyrinex.Lornezo.Engine.UI.Frame
+    Friend WithEvents lblDevCriterioCaja As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblOpeInvPas2 As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents ntxtDevCriterioCajaBI As Cyrinex.Lornezo.Engine.UI.NumericTextBox
+    Friend WithEvents lblIBase As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents Panel1 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents lblDedCriterioCaja As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblIICuota As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents Panel30 As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents lblICuota As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents Panel31 As Cyrinex.Lornezo.Engine.UI.Panel
+End Class
+End Namespace

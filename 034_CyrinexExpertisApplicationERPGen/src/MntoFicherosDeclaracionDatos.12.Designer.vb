@@ -1,0 +1,53 @@
+Partial Public Class MntoFicherosDeclaracionDatos
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+    Friend WithEvents ntxtInversionCuotaSoportadaRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtInversionCuotaDeducibleSRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtInversionCuotaSoportadaSRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtTotalDeducibleInversionBI As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents Label14 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Label15 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntxtInversionBIOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtInversionBINOR As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtInversionBIRED2 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtInversionBIRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblBienesInv As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents PnlBizGasto As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents Label8 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Label9 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntxtTotalDeducibleGastoCuotaDeducible As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaDeducibleOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaDeducibleNOR As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaDeducibleRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtTotalDeducibleGastoCuotaSoportada As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaSoportadaOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaSoportadaNOR As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaSoportadaRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaDeducibleSRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoCuotaSoportadaSRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtTotalDeducibleGastoBI As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents Label10 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Label11 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntxtGastoBIOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoBINOR As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoBIRED2 As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtGastoBIRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents lblGastos As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents PnlBizBC As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents Label7 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Label6 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntxtTotalDeducibleCompraCuotaDeducible As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaDeducibleOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaDeducibleNOR As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaDeducibleRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtTotalDeducibleCompraCuotaSoportada As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaSoportadaOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaSoportadaNOR As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaSoportadaRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaDeducibleSRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents ntxtCompraCuotaSoportadaSRED As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents NTxtTotalBIBC As Cyrinex.Expertis.Engine.UI.NumericTextBox
+    Friend WithEvents Label5 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents Label4 As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents ntxtCompBIOtros As Cyrinex.Expertis.Engine.UI.NumericTextBox
+End Class

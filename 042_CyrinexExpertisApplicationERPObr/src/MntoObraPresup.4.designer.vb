@@ -1,0 +1,52 @@
+Partial Public Class MntoObraPresup
+    Inherits Engine.UI.SimpleMnto
+
+    Friend WithEvents txtImpPresupQVariosA As Engine.UI.NumericTextBox
+    Friend WithEvents txtImpPresupQGastosA As Engine.UI.NumericTextBox
+    Friend WithEvents txtImpPresupQCentrosA As Engine.UI.NumericTextBox
+    Friend WithEvents txtImpPresupQModA As Engine.UI.NumericTextBox
+    Friend WithEvents pnlFichaTrabajoFill As Engine.UI.Panel
+    Friend WithEvents txtTextoTrabajo As Engine.UI.TextBox
+    Friend WithEvents lblTextoTrabajo As Engine.UI.Label
+    Friend WithEvents txtImpPresupA As Engine.UI.NumericTextBox
+    Friend WithEvents txtImpPresupVentaA As Engine.UI.NumericTextBox
+    Friend WithEvents FraArbol As Engine.UI.Frame
+    Friend WithEvents rbtMinimizarTree As Engine.UI.RadioButton
+    Friend WithEvents rbtMaximizarTree As Engine.UI.RadioButton
+    Friend WithEvents TvwTrabajos As System.Windows.Forms.TreeView
+    Friend WithEvents cbxTipoLinea As Engine.UI.ComboBox
+    Friend WithEvents lblTipoLinea As Engine.UI.Label
+    Friend WithEvents lblTotalPresup As Engine.UI.Label
+    Friend WithEvents lblTotal As Engine.UI.Label
+    Friend WithEvents txtTotal As Engine.UI.NumericTextBox
+    Friend WithEvents txtImpPresupVentaABis As Engine.UI.NumericTextBox
+    Friend WithEvents lblTOTALPresupVenta As Engine.UI.Label
+    Friend WithEvents lblImporteIva As Engine.UI.Label
+    Friend WithEvents UiGroupBox3 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents txtTotalIva As Engine.UI.NumericTextBox
+    Friend WithEvents AdvSubSubTipoTrabajo As Engine.UI.AdvSearch
+    Friend WithEvents lblSubSubTipoTrabajo As Engine.UI.Label
+    Friend WithEvents txtMargenTrabajoFicha As Engine.UI.NumericTextBox
+    Friend WithEvents lblImpUnitarioVtaA As Engine.UI.Label
+    Friend WithEvents txtImpUnitarioVta As Engine.UI.NumericTextBox
+    Friend WithEvents txtMargenTrabajo As Engine.UI.NumericTextBox
+    Friend WithEvents txtTotalBeneficioIndustrial As Engine.UI.NumericTextBox
+    Friend WithEvents txtTotalCoefBaja As Engine.UI.NumericTextBox
+    Friend WithEvents txtTotalGastosGenerales As Engine.UI.NumericTextBox
+    Friend WithEvents rbtPresupTrabajos As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelTrabajos As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelTrabajos As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelMat As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelMod As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelCentros As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelGastos As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelVarios As Engine.UI.RadioButton
+    Friend WithEvents rbtPorNivelMedicion As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelMat As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelMod As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelCentros As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelGastos As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelVarios As Engine.UI.RadioButton
+    Friend WithEvents rbtPorMultinivelMedicion As Engine.UI.RadioButton
+    Friend WithEvents lblMargenPresup As Engine.UI.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class MntoFichaModelo
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class MntoAccionFormativa
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+End Class

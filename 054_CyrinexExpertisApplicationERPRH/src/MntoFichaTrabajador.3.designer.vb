@@ -1,0 +1,56 @@
+Partial Public Class MntoFichaTrabajador
+	Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
+
+	Protected WithEvents advIDEstado As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents lblIDEstado As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents txtRazonContrato As Cyrinex.Expertis.Engine.UI.TextBox
+	Protected WithEvents TabPageExcedencias As Janus.Windows.UI.Tab.UITabPage
+	Protected WithEvents GridExcedencias As Cyrinex.Expertis.Engine.UI.Grid
+	Protected WithEvents TabPageContratoAnotaciones As Janus.Windows.UI.Tab.UITabPage
+	Protected WithEvents GridAnotacionesContrato As Cyrinex.Expertis.Engine.UI.Grid
+	Protected WithEvents TabPageHistorial As Janus.Windows.UI.Tab.UITabPage
+	Protected WithEvents GridHistorial As Cyrinex.Expertis.Engine.UI.Grid
+	Protected WithEvents ulDiasContrato As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents pnlOtrosDatos As Cyrinex.Expertis.Engine.UI.Panel
+	Protected WithEvents pnlSituacionContrato As Cyrinex.Expertis.Engine.UI.Panel
+	Protected WithEvents ulDescSituacionDetalle2 As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIdSituacionDetalle2 As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents ulDescSituacion2 As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIdSituacion2 As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents lblIdSituacion2 As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents lblIdSituacionDetalle2 As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents lblSalario As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents lblIDCategoria As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents chbBajoRendimiento As Cyrinex.Expertis.Engine.UI.CheckBox
+	Protected WithEvents ulDescCategoria As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIDCategoria As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents ntbSalario As Cyrinex.Expertis.Engine.UI.NumericTextBox
+	Protected WithEvents chbImprimido As Cyrinex.Expertis.Engine.UI.CheckBox
+	Protected WithEvents chbTramitadoSS As Cyrinex.Expertis.Engine.UI.CheckBox
+	Protected WithEvents chbEnviadoSS As Cyrinex.Expertis.Engine.UI.CheckBox
+	Protected WithEvents lblNumDiasContrato As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents txtIDOperario As Cyrinex.Expertis.Engine.UI.CounterTextBox
+	Protected WithEvents TabPageIT As Janus.Windows.UI.Tab.UITabPage
+	Protected WithEvents chkSustitucion As Cyrinex.Expertis.Engine.UI.CheckBox
+	Protected WithEvents FraSituacionActual As Cyrinex.Expertis.Engine.UI.Frame
+	Protected WithEvents ulDescEmpresa As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIDEmpresa As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents lblIDEmpresa1 As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents ulDescSeccion As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIDSeccion As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents lblIDSeccion1 As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents ulbDescOficio As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIdOficio As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents ulDescSituacionDetalle As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIdSituacionDetalle As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents ulDescSituacion As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIdSituacion As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents lblIdSituacion As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents lblIdSituacionDetalle As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents lblOficio As Cyrinex.Expertis.Engine.UI.Label
+	Protected WithEvents FraDatosPersonales As Cyrinex.Expertis.Engine.UI.Frame
+	Protected WithEvents ulDescPaisNcto As Cyrinex.Expertis.Engine.UI.UnderLineLabel
+	Protected WithEvents advIdPaisNacimiento As Cyrinex.Expertis.Engine.UI.AdvSearch
+	Protected WithEvents txtSufijoNSS As Cyrinex.Expertis.Engine.UI.TextBox
+	Protected WithEvents txtNSS As Cyrinex.Expertis.Engine.UI.TextBox
+End Class

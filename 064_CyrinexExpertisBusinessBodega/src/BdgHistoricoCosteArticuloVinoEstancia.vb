@@ -1,0 +1,35 @@
+Option Compare Text
+
+Imports Cyrinex.Expertis.Engine
+
+''' <summary>
+''' History entity over tbBdgHistoricoCosteArticuloVinoEstancia. It only adds key assignment to the
+''' base update process.
+''' </summary>
+Public Class BdgHistoricoCosteArticuloVinoEstancia
+  Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
+
+  Private Const cnEntidad As String = "tbBdgHistoricoCosteArticuloVinoEstancia"
+
+  Public Sub New()
+    MyBase.New(BdgHistoricoCosteArticuloVinoEstancia.cnEntidad)
+  End Sub
+
+  Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Expertis.Engine.BE.BusinessProcesses.Process)
+    MyBase.RegisterUpdateTasks(updateProcess)
+    ' Key assignment is added after the base update tasks.
+    updateProcess.AddTask(Of DataRow)(AddressOf AsignarClavePrimaria)
+  End Sub
+
+  <Expertis.Engine.BE.BusinessProcesses.Task()> _
+  Public Overloads Shared Sub AsignarClavePrimaria(ByVal data As DataRow, ByVal services As Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
+    ' Applies only to added rows. An empty or Guid.Empty IDCosteArticuloVinoEstancia gets a new
+    ' Guid and any other value is kept.
+    If data.RowState = DataRowState.Added Then
+      If Length(data("IDCosteArticuloVinoEstancia")) = 0 OrElse data("IDCosteArticuloVinoEstancia").Equals(Guid.Empty) Then
+        data("IDCosteArticuloVinoEstancia") = Guid.NewGuid
+      End If
+    End If
+  End Sub
+
+End Class

@@ -1,0 +1,63 @@
+Option Compare Text
+Option Strict Off
+Option Explicit On
+
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+
+''' <summary>
+''' Business rules for declaration lines that record product movements.
+''' </summary>
+Public Class BdgDeclaracionLineaRegMvtoProducto
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
+
+    Private Const cnEntidad As String = "tbBdgDeclaracionLineaRegMvtoProducto"
+
+    Public Sub New()
+        MyBase.New(cnEntidad)
+    End Sub
+
+    Protected Overrides Sub RegisterValidateTasks(ByVal validateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
+        MyBase.RegisterAddnewTasks(validateProcess)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatosObligatorios)
+    End Sub
+
+   ''' <summary>
+   ''' Each missing field raises its own message; null counts as missing.
+   ''' </summary>
+   <Task()> Public Shared Sub ValidarDatosObligatorios(ByVal data As DataRow, ByVal services As ServiceProvider)
+
+        If data("IDDeclaracion").Equals(System.Guid.Empty) Then
+            ApplicationService.GenerateError("El ID. Declaración es obligatorio.")
+        End If
+
+        If Length(data("IDModelo")) = 0 Then ApplicationService.GenerateError("El Modelo es obligatorio.")
+
+        If Length(data("IDModeloTipoMovimiento")) = 0 Then ApplicationService.GenerateError("El Tipo Movimiento Modelo es obligatorio.")
+
+        ' Nz turns null into -1, so null and an explicit -1 are both rejected.
+        If Nz(data("ClaseMovimiento"), -1) = -1 Then ApplicationService.GenerateError("La Clase de Movimiento es obligatoria.")
+
+        ' Null becomes the default Date, so null and the default value are both rejected.
+        If Nz(data("Fecha"), New Date) = New Date Then ApplicationService.GenerateError("La Fecha es obligatoria.")
+
+        If Nz(data("TipoDocumento"), -1) = -1 Then ApplicationService.GenerateError("El Tipo Documento es obligatorio.")
+
+    End Sub
+
+    Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
+
+        MyBase.RegisterUpdateTasks(updateProcess)
+        updateProcess.AddTask(Of DataRow)(AddressOf AsignarClavePrimaria)
+    End Sub
+
+    <Task()> Public Shared Sub AsignarClavePrimaria(ByVal data As DataRow, ByVal services As ServiceProvider)
+        ' Only rows being added get a key, and only if it is Guid.Empty or DBNull; a key already
+        ' set is kept.
+        If data.RowState = DataRowState.Added AndAlso (data("IDDeclaracionLineaRegMvtoProducto").Equals(Guid.Empty) OrElse IsDBNull(data("IDDeclaracionLineaRegMvtoProducto"))) Then
+            data("IDDeclaracionLineaRegMvtoProducto") = Guid.NewGuid()
+        End If
+    End Sub
+End Class

@@ -1,0 +1,115 @@
+Option Compare Text
+Option Strict Off
+Option Explicit On
+
+Namespace IE103Rc_CambioDest_Inter
+    
+    ''' <summary>
+    ''' Message header in the cab.xsd schema namespace. Classes with this name in other namespaces
+    ''' are separate types and cannot be assigned to one another.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8922"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+        "t/dit/adu/adi0/emcs/sw/cab.xsd"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class CabeceraTipo
+        
+        ''' <summary>
+        ''' Unlike the other cab.xsd headers, the strings here carry no token DataType, so they are
+        ''' serialized as plain xs:string.
+        ''' </summary>
+        Private emisorMensajeField As String
+        
+        Private nombreEmisorField As String
+        
+        Private receptorMensajeField As String
+        
+        ''' <summary>
+        ''' Date is a value type, so an unset field is still written, as Date.MinValue.
+        ''' </summary>
+        Private fechaPreparacionField As Date
+        
+        Private horaPreparacionField As String
+        
+        Private identificadorMensajeField As String
+        
+        Private identificadorRelacionadoField As String
+        
+        Public Property EmisorMensaje() As String
+            Get
+                Return Me.emisorMensajeField
+            End Get
+            Set
+                Me.emisorMensajeField = value
+            End Set
+        End Property
+        
+        Public Property NombreEmisor() As String
+            Get
+                Return Me.nombreEmisorField
+            End Get
+            Set
+                Me.nombreEmisorField = value
+            End Set
+        End Property
+        
+        Public Property ReceptorMensaje() As String
+            Get
+                Return Me.receptorMensajeField
+            End Get
+            Set
+                Me.receptorMensajeField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Serialized as a date only, so the time of day is dropped. The time travels separately in
+        ''' HoraPreparacion.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute(DataType:="date")>  _
+        Public Property FechaPreparacion() As Date
+            Get
+                Return Me.fechaPreparacionField
+            End Get
+            Set
+                Me.fechaPreparacionField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' A free string with no format check here. It is sent exactly as the caller sets it.
+        ''' </summary>
+        Public Property HoraPreparacion() As String
+            Get
+                Return Me.horaPreparacionField
+            End Get
+            Set
+                Me.horaPreparacionField = value
+            End Set
+        End Property
+        
+        Public Property IdentificadorMensaje() As String
+            Get
+                Return Me.identificadorMensajeField
+            End Get
+            Set
+                Me.identificadorMensajeField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Element is omitted when Nothing.
+        ''' </summary>
+        Public Property IdentificadorRelacionado() As String
+            Get
+                Return Me.identificadorRelacionadoField
+            End Get
+            Set
+                Me.identificadorRelacionadoField = value
+            End Set
+        End Property
+    End Class
+    
+End Namespace

@@ -1,0 +1,22 @@
+Imports Cyrinex.Expertis.Business.Financiero
+Imports Cyrinex.Lornezo.Business.Negocio
+Imports Cyrinex.Lornezo.Business.BusinessEnum
+
+Namespace Global.Cyrinex.Lornezo.Business.Financiero
+    ''' <summary>
+    ''' When True and multiple ledgers are enabled, one rejected entry also rejects the same
+    ''' document's entries in other years.
+    ''' </summary>
+    <Serializable()> _
+    Public Class DataPrcAddApuntesAlbaran
+        Inherits DataPrcAddApuntes
+
+        Public AsientoMultipleObligatorio As Boolean
+
+        Public Sub New(ByVal Apuntes As Data.DataTable, ByVal Analitica As Data.DataTable, Optional ByVal AsientoManual As Boolean = False, Optional ByVal AsientoMultipleObligatorio As Boolean = False)
+            MyBase.New(Apuntes, Analitica, AsientoManual)
+            Me.AsientoMultipleObligatorio = AsientoMultipleObligatorio
+        End Sub
+
+    End Class
+End Namespace

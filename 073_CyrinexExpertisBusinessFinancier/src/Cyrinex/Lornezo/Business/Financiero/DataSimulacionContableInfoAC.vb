@@ -1,0 +1,21 @@
+Imports Cyrinex.Expertis.Business.Financiero
+Imports Cyrinex.Lornezo.Business.BusinessEnum
+
+Namespace Global.Cyrinex.Lornezo.Business.Financiero
+    ''' <summary>
+    ''' The constructor replaces the empty IDLineaAlbaran default with the caller's array, even when
+    ''' that array is Nothing.
+    ''' </summary>
+    <Serializable()> _
+    Public Class DataSimulacionContableInfoAC
+        Inherits DataSimulacionContableInfo
+
+        Public IDLineaAlbaran As Integer() = New Integer() {}
+
+        Public Sub New(ByVal TipoContabilizacion As enumTipoContabilizacion, ByVal IDLineaAlbaran As Integer())
+            MyBase.New(TipoContabilizacion)
+            Me.IDLineaAlbaran = IDLineaAlbaran
+        End Sub
+
+    End Class
+End Namespace

@@ -1,0 +1,63 @@
+Option Compare Text
+
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports System.Data
+
+
+Public Class MntoCausaOT
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
+
+
+#Region "Constantes"
+    Private Const cnEntidad As String = "tbMntoCausaOT"
+#End Region
+
+
+#Region "Constructores"
+    Public Sub New()
+        MyBase.New(cnEntidad)
+    End Sub
+#End Region
+
+#Region "Reglas"
+    ''' <summary>
+    ''' Attaches Comunes.ComprobarClaseActivo as the rule for the IDClaseActivo column.
+    ''' </summary>
+    Public Overrides Function [GetBusinessRules]() As Cyrinex.Expertis.Engine.BE.BusinessRules
+
+        Dim rules As New Cyrinex.Expertis.Engine.BE.BusinessRules
+        rules.Add("IDClaseActivo", AddressOf Comunes.ComprobarClaseActivo)
+        Return rules
+    End Function
+#End Region
+
+#Region "Validaciones"
+    Protected Overloads Overrides Sub RegisterValidateTasks(ByVal validateProcess As Process)
+        MyBase.RegisterValidateTasks(validateProcess)
+
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatos)
+    End Sub
+
+    <Task()> Public Shared Sub ValidarDatos(ByVal data As DataRow, ByVal services As ServiceProvider)
+        ' The key and description check runs on every save. The per-key check below runs only
+        ' for Added rows.
+        Dim oParam As New Comunes.DataValidateEntity
+        ' Two slots, indices 0 and 1.
+        oParam.Campos = New String(1) {}
+        oParam.Campos(0) = "IDCausaOT"
+        oParam.Campos(1) = "DescCausaOT"
+        oParam.Data = data
+        ProcessServer.ExecuteTask(Of Comunes.DataValidateEntity)(AddressOf Comunes.ValidarDatosClavePrimaria, oParam, services)
+        ' oParam is reused with Campos and Data still set, so ValidarClavePrimaria receives
+        ' them along with Entidad and the key value.
+        If data.RowState = DataRowState.Added Then
+            oParam.Entidad = New MntoCausaOT
+            oParam.ValorKeyField = data("IDCausaOT")
+            ProcessServer.ExecuteTask(Of Comunes.DataValidateEntity)(AddressOf Comunes.ValidarClavePrimaria, oParam, services)
+        End If
+    End Sub
+#End Region
+
+
+End Class

@@ -1,0 +1,51 @@
+Option Compare Text
+
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports System.Data
+
+
+Public Class MntoZona
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
+
+
+#Region "Constantes"
+    Private Const cnEntidad As String = "tbMntoZona"
+#End Region
+
+
+#Region "Constructores"
+    Public Sub New()
+        MyBase.New(cnEntidad)
+    End Sub
+#End Region
+
+
+#Region "Validaciones"
+    Protected Overloads Overrides Sub RegisterValidateTasks(ByVal validateProcess As Process)
+        MyBase.RegisterValidateTasks(validateProcess)
+
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatos)
+    End Sub
+
+    <Task()> Public Shared Sub ValidarDatos(ByVal data As DataRow, ByVal services As ServiceProvider)
+        ' IDZona and DescZona are checked on every save, new or modified.
+        Dim oParam As New Comunes.DataValidateEntity
+        ' Two slots, indices 0 and 1.
+        oParam.Campos = New String(1) {}
+        oParam.Campos(0) = "IDZona"
+        oParam.Campos(1) = "DescZona"
+        oParam.Data = data
+        ProcessServer.ExecuteTask(Of Comunes.DataValidateEntity)(AddressOf Comunes.ValidarDatosClavePrimaria, oParam, services)
+        ' Only Added rows reach ValidarClavePrimaria. The reused oParam still carries Campos
+        ' and Data.
+        If data.RowState = DataRowState.Added Then
+            oParam.Entidad = New MntoZona
+            oParam.ValorKeyField = data("IDZona")
+            ProcessServer.ExecuteTask(Of Comunes.DataValidateEntity)(AddressOf Comunes.ValidarClavePrimaria, oParam, services)
+        End If
+
+    End Sub
+#End Region
+
+End Class

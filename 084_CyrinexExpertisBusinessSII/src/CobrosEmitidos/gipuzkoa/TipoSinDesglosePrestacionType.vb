@@ -1,0 +1,41 @@
+Option Compare Text
+Option Strict Off
+Option Explicit On
+
+Namespace CobrosEmitidos.gipuzkoa
+
+''' <summary>
+''' Services counterpart of TipoSinDesgloseType. It has the same two members, but Sujeta is
+''' SujetaPrestacionType. The non-subject part shares NoSujetaType with goods.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/sii/ficheros/SuministroInformacion.xsd")>  _
+Public Class TipoSinDesglosePrestacionType
+    
+    Private sujetaField As SujetaPrestacionType
+    
+    Private noSujetaField As NoSujetaType
+    
+    Public Property Sujeta() As SujetaPrestacionType
+        Get
+            Return Me.sujetaField
+        End Get
+        Set
+            Me.sujetaField = value
+        End Set
+    End Property
+    
+    Public Property NoSujeta() As NoSujetaType
+        Get
+            Return Me.noSujetaField
+        End Get
+        Set
+            Me.noSujetaField = value
+        End Set
+    End Property
+End Class
+
+End Namespace

@@ -1,0 +1,42 @@
+Option Compare Text
+Imports System.Xml.Serialization
+Imports Cyrinex.Expertis.Business.SII.FacturasEmitidas
+
+Namespace FacturasEmitidas
+    ''' <summary>
+    ''' Cancellation of an intra-community operation: the invoice key plus RefExterna, which is
+    ''' omitted when Nothing. It uses the same IDFacturaComunitariaType as
+    ''' LROperacionIntracomunitariaType.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")> _
+    Public Class LRBajaOperacionIntracomunitariaType
+        Inherits RegistroSii
+
+        Private iDFacturaField As IDFacturaComunitariaType
+
+        Private refExternaField As String
+
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(ByVal value As IDFacturaComunitariaType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set(ByVal value As String)
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+
+End Namespace

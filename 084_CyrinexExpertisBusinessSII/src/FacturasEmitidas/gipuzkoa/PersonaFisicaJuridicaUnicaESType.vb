@@ -1,0 +1,40 @@
+Imports System.ComponentModel
+Imports System.Xml.Serialization
+Namespace FacturasEmitidas.gipuzkoa
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+ System.SerializableAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/sii/ficheros/SuministroInformacion.xsd"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute()>  _
+Public Class PersonaFisicaJuridicaUnicaESType
+    
+    ''' <summary>
+    ''' A name and NIF pair, reused for Cliente and EntidadSucedida. Both are plain strings. The
+    ''' serializer applies no length or format rule to either, and Nothing omits the element.
+    ''' </summary>
+    Private nombreRazonField As String
+    
+    Private nIFField As String
+    
+    '''<remarks/>
+    Public Property NombreRazon() As String
+        Get
+            Return Me.nombreRazonField
+        End Get
+        Set
+            Me.nombreRazonField = value
+        End Set
+    End Property
+    
+    '''<remarks/>
+    Public Property NIF() As String
+        Get
+            Return Me.nIFField
+        End Get
+        Set
+            Me.nIFField = value
+        End Set
+    End Property
+End Class
+End Namespace

@@ -1,0 +1,67 @@
+Option Compare Text
+Imports System.Xml.Serialization
+
+Namespace FacturasRecibidas
+
+  ''' <summary>
+  ''' A cancellation needs IdentificacionBien as well as IDFactura, so both values must be kept from
+  ''' the record being cancelled.
+  ''' </summary>
+  <SerializableAttribute(), _
+   DebuggerStepThroughAttribute(), _
+   System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+   System.ComponentModel.DesignerCategoryAttribute("code"), _
+   XmlType(Namespace:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")> _
+  Public Class LRBajaBienesInversionType
+    Inherits RegistroSii
+
+    Private iDFacturaField As IDFacturaComunitariaType
+
+    ''' <summary>
+    ''' IdentificacionBien is a string written as given. Nothing leaves the element out.
+    ''' </summary>
+    Private identificacionBienField As String
+
+    ''' <summary>
+    ''' A Nothing string leaves RefExterna out of the XML.
+    ''' </summary>
+    Private refExternaField As String
+
+    '''<summary>
+    '''Obtiene o establece el valor IDFactura.
+    '''</summary>
+    Public Property IDFactura() As IDFacturaComunitariaType
+      Get
+        Return Me.iDFacturaField
+      End Get
+      Set(ByVal value As IDFacturaComunitariaType)
+        Me.iDFacturaField = value
+      End Set
+    End Property
+
+    '''<summary>
+    '''Obtiene o establece el valor IdentificacionBien.
+    '''</summary>
+    Public Property IdentificacionBien() As String
+      Get
+        Return Me.identificacionBienField
+      End Get
+      Set(ByVal value As String)
+        Me.identificacionBienField = value
+      End Set
+    End Property
+
+    '''<summary>
+    '''Obtiene o establece el valor RefExterna.
+    '''</summary>
+    Public Property RefExterna() As String
+      Get
+        Return Me.refExternaField
+      End Get
+      Set(ByVal value As String)
+        Me.refExternaField = value
+      End Set
+    End Property
+  End Class
+
+End Namespace

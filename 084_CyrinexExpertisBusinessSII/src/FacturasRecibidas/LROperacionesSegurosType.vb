@@ -1,0 +1,84 @@
+Option Compare Text
+Imports System.Xml.Serialization
+
+Namespace FacturasRecibidas
+
+  ''' <summary>
+  ''' This insurance operation record carries no IDFactura. Its cancellation type,
+  ''' LRBajaRegistroLROperacionesSegurosType, holds only Contraparte and ClaveOperacion, so those
+  ''' two values must be kept to cancel the record later.
+  ''' </summary>
+  <SerializableAttribute(), _
+   DebuggerStepThroughAttribute(), _
+   System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+   System.ComponentModel.DesignerCategoryAttribute("code"), _
+   XmlType(Namespace:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")> _
+ Public Class LROperacionesSegurosType
+    Inherits RegistroSii
+
+    Private contraparteField As PersonaFisicaJuridicaType
+
+    Private claveOperacionField As ClaveOperacionType
+
+    ''' <summary>
+    ''' The amount is a string written as given. The caller fixes the decimal separator and the
+    ''' number of decimals.
+    ''' </summary>
+    Private importeTotalField As String
+
+    ''' <summary>
+    ''' EntidadSucedida is typed PersonaFisicaJuridicaUnicaESType, not the PersonaFisicaJuridicaType
+    ''' used by Contraparte.
+    ''' </summary>
+    Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+
+    '''<summary>
+    '''Obtiene o establece el valor Contraparte.
+    '''</summary>
+    Public Property Contraparte() As PersonaFisicaJuridicaType
+      Get
+        Return Me.contraparteField
+      End Get
+      Set(ByVal value As PersonaFisicaJuridicaType)
+        Me.contraparteField = value
+      End Set
+    End Property
+
+    '''<summary>
+    '''Obtiene o establece el valor ClaveOperacion.
+    '''</summary>
+    Public Property ClaveOperacion() As ClaveOperacionType
+      Get
+        Return Me.claveOperacionField
+      End Get
+      Set(ByVal value As ClaveOperacionType)
+        Me.claveOperacionField = value
+      End Set
+    End Property
+
+    '''<summary>
+    '''Obtiene o establece el valor ImporteTotal.
+    '''</summary>
+    Public Property ImporteTotal() As String
+      Get
+        Return Me.importeTotalField
+      End Get
+      Set(ByVal value As String)
+        Me.importeTotalField = value
+      End Set
+    End Property
+
+    '''<summary>
+    '''Obtiene o establece el valor EntidadSucedida.
+    '''</summary>
+    Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+      Get
+        Return Me.entidadSucedidaField
+      End Get
+      Set(ByVal value As PersonaFisicaJuridicaUnicaESType)
+        Me.entidadSucedidaField = value
+      End Set
+    End Property
+  End Class
+
+End Namespace

@@ -1,0 +1,683 @@
+Option Compare Text
+
+Namespace FacturasRecibidas.araba
+
+    ''' <summary>
+    ''' Common part of every queried invoice response. XmlInclude lets an element carrying xsi:type
+    ''' be read into the matching subclass, and a subclass missing from this list throws when
+    ''' written through this type. These members are written before any subclass members, in
+    ''' declaration order, so reordering properties changes the element sequence written.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://sii.araba.eus/documentos/RespuestaConsultaLR.xsd"),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaRecibidaType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaInformadaClienteType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaInformadaProveedorType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaExpedidaType))>  _
+    Public Class FacturaRespuestaType
+        
+        Private tipoFacturaField As ClaveTipoFacturaType
+        
+        Private tipoRectificativaField As ClaveTipoRectificativaType
+        
+        ''' <summary>
+        ''' Each XxxSpecified field gates the member it is paired with. On output, the member is
+        ''' written only when its flag is True, so setting the value alone sends nothing. On input,
+        ''' the flag becomes True only if the element was present; otherwise the member keeps its
+        ''' default.
+        ''' </summary>
+        Private tipoRectificativaFieldSpecified As Boolean
+        
+        Private facturasAgrupadasField() As IDFacturaARType
+        
+        Private facturasRectificadasField() As IDFacturaARType
+        
+        Private importeRectificacionField As DesgloseRectificacionType
+        
+        Private fechaOperacionField As String
+        
+        Private claveRegimenEspecialOTrascendenciaField As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional1Field As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified As Boolean
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional2Field As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified As Boolean
+        
+        Private numRegistroAcuerdoFacturacionField As String
+        
+        ''' <summary>
+        ''' ImporteTotal and the other amounts here are plain text. They are sent and read
+        ''' unchanged, with no numeric parsing or culture formatting.
+        ''' </summary>
+        Private importeTotalField As String
+        
+        Private baseImponibleACosteField As String
+        
+        Private descripcionOperacionField As String
+        
+        Private refExternaField As String
+        
+        Private facturaSimplificadaArticulos72_73Field As SimplificadaCualificadaType
+        
+        Private facturaSimplificadaArticulos72_73FieldSpecified As Boolean
+        
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+        
+        Private regPrevioGGEEoREDEMEoCompetenciaField As RegPrevioGGEEoREDEMEoCompetenciaType
+        
+        Private regPrevioGGEEoREDEMEoCompetenciaFieldSpecified As Boolean
+        
+        Private macrodatoField As MacrodatoType
+        
+        Private macrodatoFieldSpecified As Boolean
+        
+        Public Property TipoFactura() As ClaveTipoFacturaType
+            Get
+                Return Me.tipoFacturaField
+            End Get
+            Set
+                Me.tipoFacturaField = value
+            End Set
+        End Property
+        
+        Public Property TipoRectificativa() As ClaveTipoRectificativaType
+            Get
+                Return Me.tipoRectificativaField
+            End Get
+            Set
+                Me.tipoRectificativaField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' XmlIgnore keeps the flag itself out of the XML. The serializer pairs it with
+        ''' TipoRectificativa purely by the "Specified" suffix, so renaming either property breaks
+        ''' the pairing silently.
+        ''' </summary>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property TipoRectificativaSpecified() As Boolean
+            Get
+                Return Me.tipoRectificativaFieldSpecified
+            End Get
+            Set
+                Me.tipoRectificativaFieldSpecified = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Written as a FacturasAgrupadas wrapper holding IDFacturaAgrupada items. A Nothing array
+        ''' omits the wrapper, and Nothing entries are skipped.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaAgrupada", IsNullable:=false)>  _
+        Public Property FacturasAgrupadas() As IDFacturaARType()
+            Get
+                Return Me.facturasAgrupadasField
+            End Get
+            Set
+                Me.facturasAgrupadasField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Same shape as FacturasAgrupadas, written as a FacturasRectificadas wrapper holding
+        ''' IDFacturaRectificada items.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaRectificada", IsNullable:=false)>  _
+        Public Property FacturasRectificadas() As IDFacturaARType()
+            Get
+                Return Me.facturasRectificadasField
+            End Get
+            Set
+                Me.facturasRectificadasField = value
+            End Set
+        End Property
+        
+        Public Property ImporteRectificacion() As DesgloseRectificacionType
+            Get
+                Return Me.importeRectificacionField
+            End Get
+            Set
+                Me.importeRectificacionField = value
+            End Set
+        End Property
+        
+        Public Property FechaOperacion() As String
+            Get
+                Return Me.fechaOperacionField
+            End Get
+            Set
+                Me.fechaOperacionField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' The main regime key has no Specified partner. Each of the two additional keys below is
+        ''' written only when its own flag is True.
+        ''' </summary>
+        Public Property ClaveRegimenEspecialOTrascendencia() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaField
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaField = value
+            End Set
+        End Property
+        
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1Field = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2Field = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property NumRegistroAcuerdoFacturacion() As String
+            Get
+                Return Me.numRegistroAcuerdoFacturacionField
+            End Get
+            Set
+                Me.numRegistroAcuerdoFacturacionField = value
+            End Set
+        End Property
+        
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+        
+        Public Property BaseImponibleACoste() As String
+            Get
+                Return Me.baseImponibleACosteField
+            End Get
+            Set
+                Me.baseImponibleACosteField = value
+            End Set
+        End Property
+        
+        Public Property DescripcionOperacion() As String
+            Get
+                Return Me.descripcionOperacionField
+            End Get
+            Set
+                Me.descripcionOperacionField = value
+            End Set
+        End Property
+        
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' The element name contains dots, which a VB identifier cannot hold. This attribute text
+        ''' must stay exactly as it is, otherwise the serializer falls back to the property name and
+        ''' the element no longer matches the schema.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSimplificadaArticulos7.2_7.3")>  _
+        Public Property FacturaSimplificadaArticulos72_73() As SimplificadaCualificadaType
+            Get
+                Return Me.facturaSimplificadaArticulos72_73Field
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73Field = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSimplificadaArticulos72_73Specified() As Boolean
+            Get
+                Return Me.facturaSimplificadaArticulos72_73FieldSpecified
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73FieldSpecified = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' A Nothing reference omits EntidadSucedida from the output, and its absence on input
+        ''' leaves this member as Nothing.
+        ''' </summary>
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+        
+        Public Property RegPrevioGGEEoREDEMEoCompetencia() As RegPrevioGGEEoREDEMEoCompetenciaType
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaField
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property RegPrevioGGEEoREDEMEoCompetenciaSpecified() As Boolean
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Macrodato() As MacrodatoType
+            Get
+                Return Me.macrodatoField
+            End Get
+            Set
+                Me.macrodatoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property MacrodatoSpecified() As Boolean
+            Get
+                Return Me.macrodatoFieldSpecified
+            End Get
+            Set
+                Me.macrodatoFieldSpecified = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Received-invoice response. Its own members come after all FacturaRespuestaType members in
+    ''' the XML. Compared with FacturaRespuestaInformadaClienteType, it adds Contraparte and
+    ''' CuotaDeducible.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://sii.araba.eus/documentos/RespuestaConsultaLR.xsd")>  _
+    Public Class FacturaRespuestaRecibidaType
+        Inherits FacturaRespuestaType
+        
+        Private desgloseFacturaField As DesgloseFacturaRecibidasType
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private fechaRegContableField As String
+        
+        Private cuotaDeducibleField As String
+        
+        Private pagosField As FacturaARType
+        
+        Public Property DesgloseFactura() As DesgloseFacturaRecibidasType
+            Get
+                Return Me.desgloseFacturaField
+            End Get
+            Set
+                Me.desgloseFacturaField = value
+            End Set
+        End Property
+        
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        Public Property FechaRegContable() As String
+            Get
+                Return Me.fechaRegContableField
+            End Get
+            Set
+                Me.fechaRegContableField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Deductible quota held as text. Nothing here relates it to the quotas in DesgloseFactura.
+        ''' </summary>
+        Public Property CuotaDeducible() As String
+            Get
+                Return Me.cuotaDeducibleField
+            End Get
+            Set
+                Me.cuotaDeducibleField = value
+            End Set
+        End Property
+        
+        Public Property Pagos() As FacturaARType
+            Get
+                Return Me.pagosField
+            End Get
+            Set
+                Me.pagosField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Customer-reported response. It has the same DesgloseFactura, FechaRegContable and Pagos as
+    ''' the received-invoice response, but no Contraparte or CuotaDeducible.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://sii.araba.eus/documentos/RespuestaConsultaLR.xsd")>  _
+    Public Class FacturaRespuestaInformadaClienteType
+        Inherits FacturaRespuestaType
+        
+        Private desgloseFacturaField As DesgloseFacturaRecibidasType
+        
+        Private fechaRegContableField As String
+        
+        Private pagosField As FacturaARType
+        
+        Public Property DesgloseFactura() As DesgloseFacturaRecibidasType
+            Get
+                Return Me.desgloseFacturaField
+            End Get
+            Set
+                Me.desgloseFacturaField = value
+            End Set
+        End Property
+        
+        Public Property FechaRegContable() As String
+            Get
+                Return Me.fechaRegContableField
+            End Get
+            Set
+                Me.fechaRegContableField = value
+            End Set
+        End Property
+        
+        Public Property Pagos() As FacturaARType
+            Get
+                Return Me.pagosField
+            End Get
+            Set
+                Me.pagosField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Issued-invoice response. Most members added here are optional flags, each written only when
+    ''' its Specified partner is True. Contraparte, TipoDesglose and Cobros have no flag and are
+    ''' omitted only when Nothing.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://sii.araba.eus/documentos/RespuestaConsultaLR.xsd")>  _
+    Public Class FacturaRespuestaExpedidaType
+        Inherits FacturaRespuestaType
+        
+        ''' <summary>
+        ''' Written as a DatosInmueble wrapper holding DetalleInmueble items. A Nothing array omits
+        ''' the wrapper, and Nothing entries are skipped.
+        ''' </summary>
+        Private datosInmuebleField() As DatosInmuebleType
+        
+        Private importeTransmisionInmueblesSujetoAIVAField As String
+        
+        Private emitidaPorTercerosODestinatarioField As EmitidaPorTercerosType
+        
+        Private emitidaPorTercerosODestinatarioFieldSpecified As Boolean
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField As EmitidaPorTercerosType
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified As Boolean
+        
+        Private variosDestinatariosField As VariosDestinatariosType
+        
+        Private variosDestinatariosFieldSpecified As Boolean
+        
+        Private cuponField As CuponType
+        
+        Private cuponFieldSpecified As Boolean
+        
+        Private facturaSinIdentifDestinatarioAritculo61dField As CompletaSinDestinatarioType
+        
+        Private facturaSinIdentifDestinatarioAritculo61dFieldSpecified As Boolean
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private tipoDesgloseField As FacturaRespuestaExpedidaTypeTipoDesglose
+        
+        Private cobrosField As FacturaARType
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleInmueble", IsNullable:=false)>  _
+        Public Property DatosInmueble() As DatosInmuebleType()
+            Get
+                Return Me.datosInmuebleField
+            End Get
+            Set
+                Me.datosInmuebleField = value
+            End Set
+        End Property
+        
+        Public Property ImporteTransmisionInmueblesSujetoAIVA() As String
+            Get
+                Return Me.importeTransmisionInmueblesSujetoAIVAField
+            End Get
+            Set
+                Me.importeTransmisionInmueblesSujetoAIVAField = value
+            End Set
+        End Property
+        
+        Public Property EmitidaPorTercerosODestinatario() As EmitidaPorTercerosType
+            Get
+                Return Me.emitidaPorTercerosODestinatarioField
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property EmitidaPorTercerosODestinatarioSpecified() As Boolean
+            Get
+                Return Me.emitidaPorTercerosODestinatarioFieldSpecified
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioFieldSpecified = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' This member shares EmitidaPorTercerosType with EmitidaPorTercerosODestinatario, but it
+        ''' is a separate element with its own Specified flag. Setting one flag never affects the
+        ''' other.
+        ''' </summary>
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGas() As EmitidaPorTercerosType
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasSpecified() As Boolean
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property VariosDestinatarios() As VariosDestinatariosType
+            Get
+                Return Me.variosDestinatariosField
+            End Get
+            Set
+                Me.variosDestinatariosField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property VariosDestinatariosSpecified() As Boolean
+            Get
+                Return Me.variosDestinatariosFieldSpecified
+            End Get
+            Set
+                Me.variosDestinatariosFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Cupon() As CuponType
+            Get
+                Return Me.cuponField
+            End Get
+            Set
+                Me.cuponField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property CuponSpecified() As Boolean
+            Get
+                Return Me.cuponFieldSpecified
+            End Get
+            Set
+                Me.cuponFieldSpecified = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' The element name contains dots that the property name cannot carry. This attribute text
+        ''' must stay exactly as written for the element to match.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSinIdentifDestinatarioAritculo6.1.d")>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61d() As CompletaSinDestinatarioType
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dField
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61dSpecified() As Boolean
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' TipoDesglose holds a choice between two breakdown forms; see
+        ''' FacturaRespuestaExpedidaTypeTipoDesglose.
+        ''' </summary>
+        Public Property TipoDesglose() As FacturaRespuestaExpedidaTypeTipoDesglose
+            Get
+                Return Me.tipoDesgloseField
+            End Get
+            Set
+                Me.tipoDesgloseField = value
+            End Set
+        End Property
+        
+        Public Property Cobros() As FacturaARType
+            Get
+                Return Me.cobrosField
+            End Get
+            Set
+                Me.cobrosField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Anonymous wrapper whose only content is the breakdown choice held in Item.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://sii.araba.eus/documentos/RespuestaConsultaLR.xsd")>  _
+    Public Class FacturaRespuestaExpedidaTypeTipoDesglose
+        
+        Private itemField As Object
+        
+        ''' <summary>
+        ''' The runtime type of Item picks the element: TipoSinDesgloseType is written as
+        ''' DesgloseFactura and TipoConDesgloseType as DesgloseTipoOperacion. On read, Item receives
+        ''' whichever element was present. Nothing writes neither element, and any other type throws
+        ''' when serializing.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute("DesgloseFactura", GetType(TipoSinDesgloseType)),  _
+         System.Xml.Serialization.XmlElementAttribute("DesgloseTipoOperacion", GetType(TipoConDesgloseType))>  _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+
+End Namespace

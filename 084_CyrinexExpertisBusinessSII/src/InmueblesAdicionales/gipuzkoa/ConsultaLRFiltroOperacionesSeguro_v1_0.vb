@@ -1,0 +1,7 @@
+Namespace InmueblesAdicionales.gipuzkoa
+
+#Region "Incluido en schema SuministroLRFacturasEmitas_v1_0.xsd"
+
+#End Region
+
+End Namespace

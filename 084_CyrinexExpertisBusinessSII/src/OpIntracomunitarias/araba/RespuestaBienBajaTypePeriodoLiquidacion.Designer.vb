@@ -1,0 +1,37 @@
+Option Compare Text
+Option Strict Off
+Option Explicit On
+
+Imports System.Xml.Serialization
+Namespace OpIntracomunitarias.araba
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, [Namespace]:="https://sii.araba.eus/documentos/RespuestaSuministro.xsd")> _
+    Public Class RespuestaBienBajaTypePeriodoLiquidacion
+
+        Private ejercicioField As String
+
+        Private periodoField As TipoPeriodoType
+
+        Public Property Ejercicio() As String
+            Get
+                Return Me.ejercicioField
+            End Get
+            Set(ByVal value As String)
+                Me.ejercicioField = value
+            End Set
+        End Property
+
+        Public Property Periodo() As TipoPeriodoType
+            Get
+                Return Me.periodoField
+            End Get
+            Set(ByVal value As TipoPeriodoType)
+                Me.periodoField = value
+            End Set
+        End Property
+    End Class
+End Namespace

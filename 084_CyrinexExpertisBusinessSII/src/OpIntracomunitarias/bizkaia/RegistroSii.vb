@@ -1,0 +1,5 @@
+Imports System.Xml.Serialization
+
+
+Namespace OpIntracomunitarias.bizkaia
+End Namespace

@@ -1,0 +1,40 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Xml.Serialization
+
+Namespace PagosRecibidos
+
+    ''' <summary>
+    ''' Cancellation of a travel-agency record. It sends only Contraparte, so no amount or succeeded
+    ''' entity goes with the cancellation.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroLR.xsd")> _
+    Public Class LRBajaAgenciasViajesType
+
+        Inherits RegistroSii
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+
+            Get
+
+                Return Me.contraparteField
+
+            End Get
+
+            Set(ByVal value As PersonaFisicaJuridicaType)
+
+                Me.contraparteField = value
+
+            End Set
+
+        End Property
+
+    End Class
+End Namespace

@@ -1,0 +1,1176 @@
+Option Compare Text
+Option Explicit On
+
+Namespace PagosRecibidos.bizkaia
+
+    ''' <summary>
+    ''' Base shape of one invoice in a register query answer. The XmlInclude list lets the
+    ''' serializer accept these subtypes when an element carries xsi:type. A subtype missing from
+    ''' the list cannot be read where this base type is declared. The namespace must match the
+    ''' answer schema exactly, or the elements are not bound and every property keeps its default.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/RespuestaConsultaLR.xsd"), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaRecibidaType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaInformadaClienteType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaExpedidaType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaInformadaProveedorType))> _
+    Public Class FacturaRespuestaType
+
+
+        ''' <summary>
+        ''' Value-type members cannot hold Nothing. When their element is absent, the field keeps
+        ''' the enum's zero value. Only members paired with a Specified flag can tell an absent
+        ''' element from a present one.
+        ''' </summary>
+        Private tipoFacturaField As ClaveTipoFacturaType
+
+        Private tipoRectificativaField As ClaveTipoRectificativaType
+
+        ''' <summary>
+        ''' Specified flags follow the serializer's convention. Reading sets the flag to True when
+        ''' the element was present. While the flag is False, the matching element is left out on
+        ''' writing, whatever the value field holds.
+        ''' </summary>
+        Private tipoRectificativaFieldSpecified As Boolean
+
+        ''' <summary>
+        ''' Nothing means the wrapper element was absent, so callers must test for Nothing before
+        ''' looping.
+        ''' </summary>
+        Private facturasAgrupadasField As IDFacturaARType()
+
+        Private facturasRectificadasField As IDFacturaARType()
+
+        Private importeRectificacionField As DesgloseRectificacionType
+
+        ''' <summary>
+        ''' Dates and amounts stay as the text received, with no Date or Decimal conversion while
+        ''' reading. Callers parse them and must allow for Nothing when the element is absent.
+        ''' </summary>
+        Private fechaOperacionField As String
+
+        Private claveRegimenEspecialOTrascendenciaField As IdOperacionesTrascendenciaTributariaType
+
+        Private claveRegimenEspecialOTrascendenciaAdicional1Field As IdOperacionesTrascendenciaTributariaType
+
+        Private claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified As Boolean
+
+        Private claveRegimenEspecialOTrascendenciaAdicional2Field As IdOperacionesTrascendenciaTributariaType
+
+        Private claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified As Boolean
+
+        Private numRegistroAcuerdoFacturacionField As String
+
+        Private importeTotalField As String
+
+        Private baseImponibleACosteField As String
+
+        Private descripcionOperacionField As String
+
+        Private refExternaField As String
+
+        Private facturaSimplificadaArticulos72_73Field As SimplificadaCualificadaType
+
+        Private facturaSimplificadaArticulos72_73FieldSpecified As Boolean
+
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+
+        Private regPrevioGGEEoREDEMEoCompetenciaField As RegPrevioGGEEoREDEMEoCompetenciaType
+
+        Private regPrevioGGEEoREDEMEoCompetenciaFieldSpecified As Boolean
+
+        Private macrodatoField As MacrodatoType
+
+        Private macrodatoFieldSpecified As Boolean
+
+        ''' <summary>
+        ''' TipoFactura has no Specified companion, so it is always written, as the zero value if
+        ''' never set.
+        ''' </summary>
+        Public Property TipoFactura() As ClaveTipoFacturaType
+            Get
+                Return Me.tipoFacturaField
+            End Get
+            Set(ByVal value As ClaveTipoFacturaType)
+                Me.tipoFacturaField = value
+            End Set
+        End Property
+
+        Public Property TipoRectificativa() As ClaveTipoRectificativaType
+            Get
+                Return Me.tipoRectificativaField
+            End Get
+            Set(ByVal value As ClaveTipoRectificativaType)
+                Me.tipoRectificativaField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' XmlIgnore keeps the flag itself out of the XML. The serializer pairs the flag with
+        ''' TipoRectificativa by name, so renaming either one silently breaks the pairing.
+        ''' </summary>
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property TipoRectificativaSpecified() As Boolean
+            Get
+                Return Me.tipoRectificativaFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.tipoRectificativaFieldSpecified = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Items are read from IDFacturaAgrupada elements inside a FacturasAgrupadas wrapper.
+        ''' IsNullable False means no xsi:nil items are expected or written.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaAgrupada", IsNullable:=False)> _
+        Public Property FacturasAgrupadas() As IDFacturaARType()
+            Get
+                Return Me.facturasAgrupadasField
+            End Get
+            Set(ByVal value As IDFacturaARType())
+                Me.facturasAgrupadasField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Same wrapper layout as FacturasAgrupadas, with IDFacturaRectificada items. Both lists
+        ''' use IDFacturaARType, so a change to that type affects both.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaRectificada", IsNullable:=False)> _
+        Public Property FacturasRectificadas() As IDFacturaARType()
+            Get
+                Return Me.facturasRectificadasField
+            End Get
+            Set(ByVal value As IDFacturaARType())
+                Me.facturasRectificadasField = value
+            End Set
+        End Property
+
+        Public Property ImporteRectificacion() As DesgloseRectificacionType
+            Get
+                Return Me.importeRectificacionField
+            End Get
+            Set(ByVal value As DesgloseRectificacionType)
+                Me.importeRectificacionField = value
+            End Set
+        End Property
+
+        Public Property FechaOperacion() As String
+            Get
+                Return Me.fechaOperacionField
+            End Get
+            Set(ByVal value As String)
+                Me.fechaOperacionField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The main key has no Specified flag and is always written. Only the two additional keys
+        ''' below can be omitted.
+        ''' </summary>
+        Public Property ClaveRegimenEspecialOTrascendencia() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaField
+            End Get
+            Set(ByVal value As IdOperacionesTrascendenciaTributariaType)
+                Me.claveRegimenEspecialOTrascendenciaField = value
+            End Set
+        End Property
+
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1Field
+            End Get
+            Set(ByVal value As IdOperacionesTrascendenciaTributariaType)
+                Me.claveRegimenEspecialOTrascendenciaAdicional1Field = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Paired by name with ClaveRegimenEspecialOTrascendenciaAdicional1. Leaving it False drops
+        ''' that key on writing even when a value was assigned.
+        ''' </summary>
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified = value
+            End Set
+        End Property
+
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2Field
+            End Get
+            Set(ByVal value As IdOperacionesTrascendenciaTributariaType)
+                Me.claveRegimenEspecialOTrascendenciaAdicional2Field = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified = value
+            End Set
+        End Property
+
+        Public Property NumRegistroAcuerdoFacturacion() As String
+            Get
+                Return Me.numRegistroAcuerdoFacturacionField
+            End Get
+            Set(ByVal value As String)
+                Me.numRegistroAcuerdoFacturacionField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The total is text, so arithmetic needs an explicit parse. An absent element leaves
+        ''' Nothing rather than zero.
+        ''' </summary>
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set(ByVal value As String)
+                Me.importeTotalField = value
+            End Set
+        End Property
+
+        Public Property BaseImponibleACoste() As String
+            Get
+                Return Me.baseImponibleACosteField
+            End Get
+            Set(ByVal value As String)
+                Me.baseImponibleACosteField = value
+            End Set
+        End Property
+
+        Public Property DescripcionOperacion() As String
+            Get
+                Return Me.descripcionOperacionField
+            End Get
+            Set(ByVal value As String)
+                Me.descripcionOperacionField = value
+            End Set
+        End Property
+
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set(ByVal value As String)
+                Me.refExternaField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The element name contains dots, which a VB identifier cannot, so the name is given here.
+        ''' Without it the property name would not match the XML.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSimplificadaArticulos7.2_7.3")> _
+        Public Property FacturaSimplificadaArticulos72_73() As SimplificadaCualificadaType
+            Get
+                Return Me.facturaSimplificadaArticulos72_73Field
+            End Get
+            Set(ByVal value As SimplificadaCualificadaType)
+                Me.facturaSimplificadaArticulos72_73Field = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property FacturaSimplificadaArticulos72_73Specified() As Boolean
+            Get
+                Return Me.facturaSimplificadaArticulos72_73FieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.facturaSimplificadaArticulos72_73FieldSpecified = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Reference-typed members need no Specified flag: Nothing means the element is absent and
+        ''' nothing is written.
+        ''' </summary>
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set(ByVal value As PersonaFisicaJuridicaUnicaESType)
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+
+        Public Property RegPrevioGGEEoREDEMEoCompetencia() As RegPrevioGGEEoREDEMEoCompetenciaType
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaField
+            End Get
+            Set(ByVal value As RegPrevioGGEEoREDEMEoCompetenciaType)
+                Me.regPrevioGGEEoREDEMEoCompetenciaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property RegPrevioGGEEoREDEMEoCompetenciaSpecified() As Boolean
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property Macrodato() As MacrodatoType
+            Get
+                Return Me.macrodatoField
+            End Get
+            Set(ByVal value As MacrodatoType)
+                Me.macrodatoField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property MacrodatoSpecified() As Boolean
+            Get
+                Return Me.macrodatoFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.macrodatoFieldSpecified = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Identity of a referenced invoice: the issuer's number and series, and the issue date, both
+    ''' as text. It is declared in the SuministroInformacion namespace rather than the answer
+    ''' namespace, so its child elements are matched under that namespace.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class IDFacturaARType
+
+
+        Private numSerieFacturaEmisorField As String
+
+        Private fechaExpedicionFacturaEmisorField As String
+
+        Public Property NumSerieFacturaEmisor() As String
+            Get
+                Return Me.numSerieFacturaEmisorField
+            End Get
+            Set(ByVal value As String)
+                Me.numSerieFacturaEmisorField = value
+            End Set
+        End Property
+
+        Public Property FechaExpedicionFacturaEmisor() As String
+            Get
+                Return Me.fechaExpedicionFacturaEmisorField
+            End Get
+            Set(ByVal value As String)
+                Me.fechaExpedicionFacturaEmisorField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Correction amounts, all as text. Each is Nothing when its element is absent.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class DesgloseRectificacionType
+
+
+        Private baseRectificadaField As String
+
+        Private cuotaRectificadaField As String
+
+        Private cuotaRecargoRectificadoField As String
+
+        Public Property BaseRectificada() As String
+            Get
+                Return Me.baseRectificadaField
+            End Get
+            Set(ByVal value As String)
+                Me.baseRectificadaField = value
+            End Set
+        End Property
+
+        Public Property CuotaRectificada() As String
+            Get
+                Return Me.cuotaRectificadaField
+            End Get
+            Set(ByVal value As String)
+                Me.cuotaRectificadaField = value
+            End Set
+        End Property
+
+        Public Property CuotaRecargoRectificado() As String
+            Get
+                Return Me.cuotaRecargoRectificadoField
+            End Get
+            Set(ByVal value As String)
+                Me.cuotaRecargoRectificadoField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Answer invoice variant with supplier-side data. The serializer handles the inherited base
+    ''' members before the ones declared here, so moving a member between the two classes changes
+    ''' the element order.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/RespuestaConsultaLR.xsd")> _
+    Public Class FacturaRespuestaInformadaProveedorType
+        Inherits FacturaRespuestaType
+
+
+        Private datosInmuebleField As DatosInmuebleType()
+
+        Private importeTransmisionInmueblesSujetoAIVAField As String
+
+        Private emitidaPorTercerosODestinatarioField As EmitidaPorTercerosType
+
+        Private emitidaPorTercerosODestinatarioFieldSpecified As Boolean
+
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField As EmitidaPorTercerosType
+
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified As Boolean
+
+        Private variosDestinatariosField As VariosDestinatariosType
+
+        Private variosDestinatariosFieldSpecified As Boolean
+
+        Private cuponField As CuponType
+
+        Private cuponFieldSpecified As Boolean
+
+        Private facturaSinIdentifDestinatarioAritculo61dField As CompletaSinDestinatarioType
+
+        Private facturaSinIdentifDestinatarioAritculo61dFieldSpecified As Boolean
+
+        Private tipoDesgloseField As FacturaRespuestaInformadaProveedorTypeTipoDesglose
+
+        Private cobrosField As FacturaARType
+
+        ''' <summary>
+        ''' Items are read from DetalleInmueble elements inside a DatosInmueble wrapper. Nothing
+        ''' means the wrapper was absent.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleInmueble", IsNullable:=False)> _
+        Public Property DatosInmueble() As DatosInmuebleType()
+            Get
+                Return Me.datosInmuebleField
+            End Get
+            Set(ByVal value As DatosInmuebleType())
+                Me.datosInmuebleField = value
+            End Set
+        End Property
+
+        Public Property ImporteTransmisionInmueblesSujetoAIVA() As String
+            Get
+                Return Me.importeTransmisionInmueblesSujetoAIVAField
+            End Get
+            Set(ByVal value As String)
+                Me.importeTransmisionInmueblesSujetoAIVAField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The flags below follow the same Specified pairing as the base class. Each flag must be
+        ''' True for its enum value to be written.
+        ''' </summary>
+        Public Property EmitidaPorTercerosODestinatario() As EmitidaPorTercerosType
+            Get
+                Return Me.emitidaPorTercerosODestinatarioField
+            End Get
+            Set(ByVal value As EmitidaPorTercerosType)
+                Me.emitidaPorTercerosODestinatarioField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property EmitidaPorTercerosODestinatarioSpecified() As Boolean
+            Get
+                Return Me.emitidaPorTercerosODestinatarioFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.emitidaPorTercerosODestinatarioFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGas() As EmitidaPorTercerosType
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField
+            End Get
+            Set(ByVal value As EmitidaPorTercerosType)
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasSpecified() As Boolean
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property VariosDestinatarios() As VariosDestinatariosType
+            Get
+                Return Me.variosDestinatariosField
+            End Get
+            Set(ByVal value As VariosDestinatariosType)
+                Me.variosDestinatariosField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property VariosDestinatariosSpecified() As Boolean
+            Get
+                Return Me.variosDestinatariosFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.variosDestinatariosFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property Cupon() As CuponType
+            Get
+                Return Me.cuponField
+            End Get
+            Set(ByVal value As CuponType)
+                Me.cuponField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property CuponSpecified() As Boolean
+            Get
+                Return Me.cuponFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.cuponFieldSpecified = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The element name contains dots, so it is given here. It must stay character for
+        ''' character as the schema spells it, or the element is not matched.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSinIdentifDestinatarioAritculo6.1.d")> _
+        Public Property FacturaSinIdentifDestinatarioAritculo61d() As CompletaSinDestinatarioType
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dField
+            End Get
+            Set(ByVal value As CompletaSinDestinatarioType)
+                Me.facturaSinIdentifDestinatarioAritculo61dField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property FacturaSinIdentifDestinatarioAritculo61dSpecified() As Boolean
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Holds the breakdown choice described on its own type. Nothing means no breakdown element
+        ''' was present.
+        ''' </summary>
+        Public Property TipoDesglose() As FacturaRespuestaInformadaProveedorTypeTipoDesglose
+            Get
+                Return Me.tipoDesgloseField
+            End Get
+            Set(ByVal value As FacturaRespuestaInformadaProveedorTypeTipoDesglose)
+                Me.tipoDesgloseField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Cobros uses the same type as Pagos in the customer variant.
+        ''' </summary>
+        Public Property Cobros() As FacturaARType
+            Get
+                Return Me.cobrosField
+            End Get
+            Set(ByVal value As FacturaARType)
+                Me.cobrosField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Wrapper for a schema choice: Item holds exactly one of two breakdowns, and the element name
+    ''' read decides its runtime type. AnonymousType True means the schema defines it inline, with
+    ''' no type name of its own in the XML.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/RespuestaConsultaLR.xsd")> _
+    Public Class FacturaRespuestaInformadaProveedorTypeTipoDesglose
+
+        Private itemField As Object
+
+        ''' <summary>
+        ''' DesgloseTipoOperacion yields TipoConDesgloseType and DesgloseFactura yields
+        ''' TipoSinDesgloseType. Assigning an object of any other type makes serialization fail.
+        ''' Callers must test the runtime type with TypeOf before casting. Nothing writes no
+        ''' breakdown.
+        ''' </summary>
+        <System.Xml.Serialization.XmlElementAttribute("DesgloseTipoOperacion", GetType(TipoConDesgloseType)), _
+         System.Xml.Serialization.XmlElementAttribute("DesgloseFactura", GetType(TipoSinDesgloseType))> _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set(ByVal value As Object)
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Breakdown not split by operation kind: a subject part and a not-subject part. Either may be
+    ''' Nothing when its element is absent.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class TipoSinDesgloseType
+
+
+        Private sujetaField As SujetaType
+
+        Private noSujetaField As NoSujetaType
+
+        Public Property Sujeta() As SujetaType
+            Get
+                Return Me.sujetaField
+            End Get
+            Set(ByVal value As SujetaType)
+                Me.sujetaField = value
+            End Set
+        End Property
+
+        Public Property NoSujeta() As NoSujetaType
+            Get
+                Return Me.noSujetaField
+            End Get
+            Set(ByVal value As NoSujetaType)
+                Me.noSujetaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Subject amounts: exempt lines as a list, non-exempt data as one block. Either can be
+    ''' Nothing.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class SujetaType
+
+
+        Private exentaField As DetalleExentaType()
+
+        Private noExentaField As SujetaTypeNoExenta
+
+        ''' <summary>
+        ''' Items are read from DetalleExenta elements inside an Exenta wrapper. A Nothing array and
+        ''' an empty one should both be handled.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleExenta", IsNullable:=False)> _
+        Public Property Exenta() As DetalleExentaType()
+            Get
+                Return Me.exentaField
+            End Get
+            Set(ByVal value As DetalleExentaType())
+                Me.exentaField = value
+            End Set
+        End Property
+
+        Public Property NoExenta() As SujetaTypeNoExenta
+            Get
+                Return Me.noExentaField
+            End Get
+            Set(ByVal value As SujetaTypeNoExenta)
+                Me.noExentaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One exempt line: an optional exemption cause and its base as text.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class DetalleExentaType
+
+
+        Private causaExencionField As CausaExencionType
+
+        Private causaExencionFieldSpecified As Boolean
+
+        Private baseImponibleField As String
+
+        Public Property CausaExencion() As CausaExencionType
+            Get
+                Return Me.causaExencionField
+            End Get
+            Set(ByVal value As CausaExencionType)
+                Me.causaExencionField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' False when the cause element was absent. In that case CausaExencion holds the enum's
+        ''' zero value and must not be read as a real cause.
+        ''' </summary>
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property CausaExencionSpecified() As Boolean
+            Get
+                Return Me.causaExencionFieldSpecified
+            End Get
+            Set(ByVal value As Boolean)
+                Me.causaExencionFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set(ByVal value As String)
+                Me.baseImponibleField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Non-exempt block of a subject operation, defined inline in the schema. It holds the
+    ''' non-exempt kind and the rate lines.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class SujetaTypeNoExenta
+
+
+        Private tipoNoExentaField As TipoOperacionSujetaNoExentaType
+
+        Private desgloseIVAField As DetalleIVAEmitidaType()
+
+        ''' <summary>
+        ''' No Specified flag, so this kind is always written when the block exists. It reads as the
+        ''' zero value if the element was absent.
+        ''' </summary>
+        Public Property TipoNoExenta() As TipoOperacionSujetaNoExentaType
+            Get
+                Return Me.tipoNoExentaField
+            End Get
+            Set(ByVal value As TipoOperacionSujetaNoExentaType)
+                Me.tipoNoExentaField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Items are read from DetalleIVA elements inside a DesgloseIVA wrapper.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleIVA", IsNullable:=False)> _
+        Public Property DesgloseIVA() As DetalleIVAEmitidaType()
+            Get
+                Return Me.desgloseIVAField
+            End Get
+            Set(ByVal value As DetalleIVAEmitidaType())
+                Me.desgloseIVAField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One tax-rate line with rate, base and charged amount. It also carries equivalence surcharge
+    ''' rate and amount, all as text, each Nothing when absent.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class DetalleIVAEmitidaType
+
+
+        Private tipoImpositivoField As String
+
+        Private baseImponibleField As String
+
+        Private cuotaRepercutidaField As String
+
+        Private tipoRecargoEquivalenciaField As String
+
+        Private cuotaRecargoEquivalenciaField As String
+
+        Public Property TipoImpositivo() As String
+            Get
+                Return Me.tipoImpositivoField
+            End Get
+            Set(ByVal value As String)
+                Me.tipoImpositivoField = value
+            End Set
+        End Property
+
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set(ByVal value As String)
+                Me.baseImponibleField = value
+            End Set
+        End Property
+
+        Public Property CuotaRepercutida() As String
+            Get
+                Return Me.cuotaRepercutidaField
+            End Get
+            Set(ByVal value As String)
+                Me.cuotaRepercutidaField = value
+            End Set
+        End Property
+
+        Public Property TipoRecargoEquivalencia() As String
+            Get
+                Return Me.tipoRecargoEquivalenciaField
+            End Get
+            Set(ByVal value As String)
+                Me.tipoRecargoEquivalenciaField = value
+            End Set
+        End Property
+
+        Public Property CuotaRecargoEquivalencia() As String
+            Get
+                Return Me.cuotaRecargoEquivalenciaField
+            End Get
+            Set(ByVal value As String)
+                Me.cuotaRecargoEquivalenciaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Amounts not subject to tax, as text. Either may be Nothing.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class NoSujetaType
+
+
+        Private importePorArticulos7_14_OtrosField As String
+
+        Private importeTAIReglasLocalizacionField As String
+
+        Public Property ImportePorArticulos7_14_Otros() As String
+            Get
+                Return Me.importePorArticulos7_14_OtrosField
+            End Get
+            Set(ByVal value As String)
+                Me.importePorArticulos7_14_OtrosField = value
+            End Set
+        End Property
+
+        Public Property ImporteTAIReglasLocalizacion() As String
+            Get
+                Return Me.importeTAIReglasLocalizacionField
+            End Get
+            Set(ByVal value As String)
+                Me.importeTAIReglasLocalizacionField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Breakdown split by operation kind. Services use a separate type whose rate lines carry no
+    ''' surcharge fields. Deliveries reuse TipoSinDesgloseType. Either part is Nothing when absent.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class TipoConDesgloseType
+
+
+        Private prestacionServiciosField As TipoSinDesglosePrestacionType
+
+        Private entregaField As TipoSinDesgloseType
+
+        Public Property PrestacionServicios() As TipoSinDesglosePrestacionType
+            Get
+                Return Me.prestacionServiciosField
+            End Get
+            Set(ByVal value As TipoSinDesglosePrestacionType)
+                Me.prestacionServiciosField = value
+            End Set
+        End Property
+
+        Public Property Entrega() As TipoSinDesgloseType
+            Get
+                Return Me.entregaField
+            End Get
+            Set(ByVal value As TipoSinDesgloseType)
+                Me.entregaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Same layout as TipoSinDesgloseType, except that the subject part uses the services-specific
+    ''' type.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class TipoSinDesglosePrestacionType
+
+
+        Private sujetaField As SujetaPrestacionType
+
+        Private noSujetaField As NoSujetaType
+
+        Public Property Sujeta() As SujetaPrestacionType
+            Get
+                Return Me.sujetaField
+            End Get
+            Set(ByVal value As SujetaPrestacionType)
+                Me.sujetaField = value
+            End Set
+        End Property
+
+        Public Property NoSujeta() As NoSujetaType
+            Get
+                Return Me.noSujetaField
+            End Get
+            Set(ByVal value As NoSujetaType)
+                Me.noSujetaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Services counterpart of SujetaType: it shares the exempt line type, but has its own
+    ''' non-exempt block.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class SujetaPrestacionType
+
+
+        Private exentaField As DetalleExentaType()
+
+        Private noExentaField As SujetaPrestacionTypeNoExenta
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleExenta", IsNullable:=False)> _
+        Public Property Exenta() As DetalleExentaType()
+            Get
+                Return Me.exentaField
+            End Get
+            Set(ByVal value As DetalleExentaType())
+                Me.exentaField = value
+            End Set
+        End Property
+
+        Public Property NoExenta() As SujetaPrestacionTypeNoExenta
+            Get
+                Return Me.noExentaField
+            End Get
+            Set(ByVal value As SujetaPrestacionTypeNoExenta)
+                Me.noExentaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Services non-exempt block, defined inline in the schema. Its rate lines are
+    ''' DetalleIVAEmitidaPrestacionType rather than DetalleIVAEmitidaType.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class SujetaPrestacionTypeNoExenta
+
+
+        Private tipoNoExentaField As TipoOperacionSujetaNoExentaType
+
+        Private desgloseIVAField As DetalleIVAEmitidaPrestacionType()
+
+        Public Property TipoNoExenta() As TipoOperacionSujetaNoExentaType
+            Get
+                Return Me.tipoNoExentaField
+            End Get
+            Set(ByVal value As TipoOperacionSujetaNoExentaType)
+                Me.tipoNoExentaField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Uses the same DetalleIVA item name as the delivery block. The item type differs, so the
+        ''' two arrays cannot be assigned to each other.
+        ''' </summary>
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleIVA", IsNullable:=False)> _
+        Public Property DesgloseIVA() As DetalleIVAEmitidaPrestacionType()
+            Get
+                Return Me.desgloseIVAField
+            End Get
+            Set(ByVal value As DetalleIVAEmitidaPrestacionType())
+                Me.desgloseIVAField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Services rate line with rate, base and charged amount only. Unlike DetalleIVAEmitidaType, it
+    ''' keeps no equivalence surcharge values.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroInformacion.xsd")> _
+    Public Class DetalleIVAEmitidaPrestacionType
+
+
+        Private tipoImpositivoField As String
+
+        Private baseImponibleField As String
+
+        Private cuotaRepercutidaField As String
+
+        Public Property TipoImpositivo() As String
+            Get
+                Return Me.tipoImpositivoField
+            End Get
+            Set(ByVal value As String)
+                Me.tipoImpositivoField = value
+            End Set
+        End Property
+
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set(ByVal value As String)
+                Me.baseImponibleField = value
+            End Set
+        End Property
+
+        Public Property CuotaRepercutida() As String
+            Get
+                Return Me.cuotaRepercutidaField
+            End Get
+            Set(ByVal value As String)
+                Me.cuotaRepercutidaField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Answer invoice variant with customer-side data: breakdown, accounting registration date and
+    ''' payments. It is listed in the base class's XmlInclude set, so it can be read wherever the
+    ''' base type is declared.
+    ''' </summary>
+    <System.SerializableAttribute(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/sii/documentos/RespuestaConsultaLR.xsd")> _
+    Public Class FacturaRespuestaInformadaClienteType
+        Inherits FacturaRespuestaType
+
+
+        ''' <summary>
+        ''' The relative order of these members decides the element order on writing, so keep it
+        ''' when adding or moving members.
+        ''' </summary>
+        Private desgloseFacturaField As DesgloseFacturaRecibidasType
+        Private fechaRegContableField As String
+        Private pagosField As FacturaARType
+
+        Public Property DesgloseFactura() As DesgloseFacturaRecibidasType
+            Get
+                Return Me.desgloseFacturaField
+            End Get
+            Set(ByVal value As DesgloseFacturaRecibidasType)
+                Me.desgloseFacturaField = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The accounting registration date stays as text like the other dates. It is Nothing when
+        ''' the element is absent.
+        ''' </summary>
+        Public Property FechaRegContable() As String
+            Get
+                Return Me.fechaRegContableField
+            End Get
+            Set(ByVal value As String)
+                Me.fechaRegContableField = value
+            End Set
+        End Property
+
+        Public Property Pagos() As FacturaARType
+            Get
+                Return Me.pagosField
+            End Get
+            Set(ByVal value As FacturaARType)
+                Me.pagosField = value
+            End Set
+        End Property
+    End Class
+
+End Namespace

@@ -1,0 +1,56 @@
+Imports System.Xml.Serialization
+
+Namespace PagosRecibidos.bizkaia
+''' <summary>
+''' Same members as LRCobrosMetalicoType, but a separate XML type name, so one cannot stand in for
+''' the other.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.8018"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.bizkaia.eus/ogasuna/sii/documentos/SuministroLR.xsd")>  _
+Public Class LRAgenciasViajesType
+    Inherits RegistroSii
+    
+    Private contraparteField As PersonaFisicaJuridicaType
+    
+    ''' <summary>
+    ''' The text is written unchanged. Format with the invariant culture so 1234.56 becomes
+    ''' "1234.56", not "1234,56".
+    ''' </summary>
+    Private importeTotalField As String
+    
+    Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+    
+    '''<remarks/>
+    Public Property Contraparte() As PersonaFisicaJuridicaType
+        Get
+            Return Me.contraparteField
+        End Get
+        Set
+            Me.contraparteField = value
+        End Set
+    End Property
+    
+    '''<remarks/>
+    Public Property ImporteTotal() As String
+        Get
+            Return Me.importeTotalField
+        End Get
+        Set
+            Me.importeTotalField = value
+        End Set
+    End Property
+    
+    '''<remarks/>
+    Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+        Get
+            Return Me.entidadSucedidaField
+        End Get
+        Set
+            Me.entidadSucedidaField = value
+        End Set
+    End Property
+End Class
+End Namespace

@@ -1,0 +1,25 @@
+namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
+{
+    /// <summary>
+    /// Decides what a flow control does when a visited task throws.
+    /// </summary>
+    public enum OnExceptionBehaviour
+    {
+        /// <summary>
+        /// Lanza la excepción inmediatamente.
+        /// </summary>
+        ThrowException,
+        /// <summary>
+        /// No detiene la ejecución de la tarea y continúa con la tarea definida luego de la tarea en la cual se genera el error.
+        /// </summary>
+        NextTask,
+        /// <summary>
+        /// No detiene la ejecución de la tarea y vuelve a ejecutar la tarea original que causó el error.
+        /// </summary>
+        NextLoop,
+        /// <summary>
+        /// Detiene la ejecución de la tarea no continúa con la siguiente y sale de la tarea en la cual se genera el error.
+        /// </summary>
+        Exit
+    }
+}

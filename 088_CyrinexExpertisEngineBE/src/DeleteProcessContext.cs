@@ -1,0 +1,7 @@
+namespace Cyrinex.Expertis.Engine.BE
+{
+    public class DeleteProcessContext
+    {
+        public bool Deleted;
+    }
+}

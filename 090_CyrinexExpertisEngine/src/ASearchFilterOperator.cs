@@ -1,0 +1,24 @@
+#region Usings
+
+using System.Xml.Serialization;
+
+#endregion
+
+namespace Cyrinex.Expertis.Engine
+{
+    #region ASearchFilterOperator
+    /// <summary>
+    /// The numbering has gaps: 16 and 17 are unused and None is -1. Stored values depend on these
+    /// numbers, so members must not be renumbered.
+    /// </summary>
+    public enum ASearchFilterOperator
+    {
+        None = -1, Equal = 0, LessThan = 1, LessThanOrEqual = 2, GreatherThan = 3,
+        GreatherThanOrEqual = 4, NotEqual = 5, Like = 6, NotLike = 7, Between = 8,
+        Day = 9, Week = 10, Month = 11, Year = 12, BeginWith = 13, NotBeginWith = 14,
+        FinishWith = 15, NotFinishWith = 18, DynamicDate = 19, BeginWithFinishWith = 20,
+        NotBeginWithNotFinishWith = 21, BeginWithNotFinishWith = 22, NotBeginWithFinishWith = 23,
+        IsNull = 24, NotIsNull = 25
+    }
+    #endregion
+}

@@ -1,0 +1,11 @@
+namespace Cyrinex.Expertis.Engine
+{
+    /// <summary>
+    /// Explicit values 0 and 1.
+    /// </summary>
+    public enum BackgroundImageMode
+    {
+        Normal = 0,
+        Strech = 1
+    }
+}

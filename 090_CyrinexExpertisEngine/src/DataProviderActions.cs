@@ -1,0 +1,22 @@
+#region Usings
+using System;
+#endregion
+
+namespace Cyrinex.Expertis.Engine
+{
+	#region Enum DataProviderActions
+	/// <summary>
+	/// Acciones que hay que realizar con el DataProvider.
+    /// All = 6
+	/// </summary>
+	public enum DataProviderActions
+	{
+		/// <summary>
+		/// Values are explicit and contiguous from 0 to 9.
+		/// </summary>
+		GoFirst = 0, GoNext = 1, GoPrevious = 2, GoLast = 3, GoRecord = 4, SchemaOnly = 5,
+        All = 6, Update = 7, NewRecord = 8,
+        Refresh = 9
+			}
+			#endregion
+}

@@ -1,0 +1,10 @@
+namespace Cyrinex.Expertis.Engine
+{
+    public enum  RequeryMode
+    {
+        /// <summary>
+        /// ActiveRecord = 0 is the default value.
+        /// </summary>
+        ActiveRecord = 0, AllRecords = 1
+    }
+}

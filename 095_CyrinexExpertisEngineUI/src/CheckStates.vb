@@ -1,0 +1,7 @@
+''' <summary>
+''' Values are fixed at 0 and 1, so converting to Integer gives a flag.
+''' </summary>
+Public Enum CheckStates
+    UnChecked = 0
+    Checked = 1
+End Enum

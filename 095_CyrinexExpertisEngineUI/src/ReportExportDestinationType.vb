@@ -1,0 +1,9 @@
+''' <summary>
+''' Values are implicit from 0, so NoDestination is the default of an unset field.
+''' </summary>
+Public Enum ReportExportDestinationType
+    NoDestination
+    DiskFile
+    Mail
+    Printer
+End Enum

@@ -1,0 +1,14 @@
+''' <summary>
+''' Values are explicit and listed out of order; NoFormat is 0, the default.
+''' </summary>
+Public Enum ReportExportFormatType
+    CrystalReport = 1
+    Excel = 4
+    HTML32 = 6
+    HTML40 = 7
+    NoFormat = 0
+    PDF = 5
+    RTF = 2
+    WordForWindows = 3
+    ExcelRecord = 8
+End Enum

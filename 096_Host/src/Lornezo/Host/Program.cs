@@ -1,0 +1,26 @@
+using System.ServiceProcess;
+using System.Diagnostics;
+
+namespace Lornezo.Host
+{
+    static class Program
+    {
+        static void Main()
+        {
+            // Every WriteEntry uses the service name as its source, so the source must exist
+            // before the service runs.
+            if (!EventLog.SourceExists(Properties.Settings.Default.ServiceName))
+                EventLog.CreateEventSource(Properties.Settings.Default.ServiceName, "Application");
+
+            if (Properties.Settings.Default.httpBaseNS == null)
+                EventLog.WriteEntry(Properties.Settings.Default.ServiceName, "Missing Name Space 'httpBaseNS' setting in app.Config", EventLogEntryType.Error);
+
+            ServiceBase[] ServicesToRun;
+            ServicesToRun = new ServiceBase[] 
+			{ 
+				new ExpertisHost() 
+			};
+            ServiceBase.Run(ServicesToRun);
+        }
+    }
+}

@@ -1,0 +1,1620 @@
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered by position from 0, SatisfaccionTrabajador to General as 0 to 5. Adding or moving a
+    ''' member renumbers every member after it.
+    ''' </summary>
+    Public Enum enumRHTipoEncuesta
+        SatisfaccionTrabajador
+        SatisfaccionFormacion
+        SatisfaccionCliente
+        SatisfaccionProveedor
+        SatisfaccionCuenta
+        General
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumRHTipoFormacion
+        Interno
+        Externo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumRHTipoIT
+        Accidente
+        Enfermedad
+        Maternidad
+        Otros
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumRHTipoParte
+        Baja
+        Confirmacion
+        Alta
+        Otros
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumRHTipoSancion
+        Sancion
+        Amonestacion
+        Otros
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumRHTipoTurno
+        Mañana
+        Tarde
+        Ambos
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Cancel is 0, so an unset enumRespuesta reads as Cancel. Ok is 1, not the -1 that a Boolean
+    ''' True converts to in Visual Basic.
+    ''' </summary>
+    Public Enum enumRespuesta
+        Ok = 1
+        Cancel = 0
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' STLSolicitada is 0, STLRecibida is 2 and STLCerrada is 3, so the value 1 has no member.
+    ''' </summary>
+    Public Enum enumSTLEstadoLinea
+        STLSolicitada
+        STLRecibida = 2
+        STLCerrada
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumSexo
+        Hombre
+        Mujer
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' No is 0 and Si is 1. CInt(True) gives -1 in Visual Basic, not 1, so converting a Boolean to
+    ''' a number does not give Si. Test the Boolean and pick the member instead.
+    ''' </summary>
+    Public Enum enumSiNo
+        No
+        Si
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered by position, from Cobro as 0 to Promotoras as 13. Inserting or reordering members
+    ''' renumbers the ones below.
+    ''' </summary>
+    Public Enum enumSimulacionTesoreria
+        Cobro
+        Pago
+        FVNoContabilizada
+        FCNoContabilizada
+        AVNoFacturado
+        ACNoFacturado
+        PVPendiente
+        PCPendiente
+        OVNoFacturada
+        OCNoFacturada
+        BancoPropio
+        CobroPeriodico
+        PagoPeriodico
+        Promotoras
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Every value is set from 0 to 8 with none skipped. SinDefinir is 0, which is also the value
+    ''' of an unset field.
+    ''' </summary>
+    Public Enum enumSituacionInmuebleCab
+        SinDefinir = 0
+        TerritorioEspañolNoComunidad = 1
+        TerritorioComunidad = 2
+        TerritorioSinReferencia = 3
+        TerritorioExtranjero = 4
+        Guipuzkoa = 5
+        Alava = 6
+        Bizkaia = 7
+        Navarra = 8
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTaxCode
+        Exento
+        Superreducido
+        Reducido
+        General
+        Otros
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' This is the only member, and it is 0, so every unset value of this type reads as
+    ''' AsignarCampo.
+    ''' </summary>
+    Public Enum enumTipoAccion
+        AsignarCampo = 0
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoAccionPreciosObras
+        IncrementarDecrementarPrecio
+        RecuperarPrecioCoste
+        RecuperarPrecioVenta
+        AplicarMargen
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoActualizacion
+        Corregir
+        Eliminar
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoActualizacionPreciosObras
+        PrecioCosteRecalcularPrecioVenta
+        PrecioCosteRecalcularMargen
+        PrecioVentaRecalcularMargen
+        MargenRecalcularPrecioVenta
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Because NoEsDeSistema is -1, Desconocido is 0, the value an unset variable of this type
+    ''' holds. Normal is then 1 and AbonoDistribuidor is 11.
+    ''' </summary>
+    Public Enum enumTipoAlbaran
+        NoEsDeSistema = -1
+        Desconocido
+        Normal
+        Servicio
+        Deposito
+        Consumo
+        RetornoAlquiler
+        DevolucionGeneral
+        DevolucionPedido
+        DevolucionCalidad
+        Intercambio
+        ExpedDistribuidor  '' Expedicion desde almacen/delegacion de distribuidor a almacen/delegacion de cliente
+        AbonoDistribuidor
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoAsiento
+        taProveedorConPagoNPyNC
+        taProveedorConPagoPyNC
+        taProveedorSinPago
+        taBancoSinPago
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoAsientoFV
+        taClienteConCobroNNyNC
+        taClienteConCobroCyNC
+        taClienteSinCobro
+        taBancoSinCobro
+        taClienteBancoCobroC
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoAsientoRemesa
+        Banco_a_Cliente
+        Banco_a_EfectoDto
+        Banco_a_EfectoDto_EfectoClte
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoCaracteristica
+        Valor
+        Formula
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' ClienteProduccion is 0 and therefore also the unset value.
+    ''' </summary>
+    Public Enum enumTipoCertificacion
+        ClienteProduccion = 0
+        Cliente = 1
+        Produccion = 2
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Cliente and Produccion keep the numbers they have in enumTipoCertificacion, 1 and 2, so a
+    ''' value converts between the two types by number. The value 0 names no member here.
+    ''' </summary>
+    Public Enum enumTipoCertificacionCP
+        'Sólo la utilizo en FormEnvCert porque el tipo ClienteProduccion no está permitido
+        Cliente = 1
+        Produccion = 2
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoCertificacionCabecera
+        tccTrabajo
+        tccCapitulo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoChequeo
+        tcCalidad
+        tcImplantacion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoCodAutomatica
+        Familia
+        SubFamilia
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Declaration order is not numeric order. EfectosProveedor is pinned to 12 right after
+    ''' Proveedor (5), and BancoPropio restarts the count at 6, so ClienteGrupo to
+    ''' InmovilizadoLargoPlazo take 7 to 11. Each value from 0 to 13 is used once.
+    ''' </summary>
+    Public Enum enumTipoCodigo
+        Articulo
+        Cliente
+        EfectosCliente
+        EfectosGestionCobros
+        Anticipos
+        Proveedor
+        ''' <summary>
+        ''' A member added without a value just below this line would take 13 and share it with
+        ''' EfectosCartera. Visual Basic accepts duplicate enum values without a warning.
+        ''' </summary>
+        EfectosProveedor = 12
+
+        ''' <summary>
+        ''' This line restarts the count, so moving or deleting it renumbers ClienteGrupo through
+        ''' InmovilizadoLargoPlazo.
+        ''' </summary>
+        BancoPropio = 6
+        ClienteGrupo
+        ProveedorGrupo
+        Acreedor
+        InmovilizadoCortoPlazo
+        InmovilizadoLargoPlazo
+        EfectosCartera = 13
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Every member has an explicit value and the values are not consecutive. A new member needs
+    ''' its own number: one left unnumbered takes the value above plus one, so after TipoOrigen it
+    ''' would be 3 and collide with REgimenFiscal.
+    ''' </summary>
+    Public Enum enumTipoCodigoEMCS
+        ''' <summary>
+        ''' This is the only negative value, so a check or loop over the positive codes does not
+        ''' include it.
+        ''' </summary>
+        ConfiguracionURL = -1
+        TipoOrigen = 2
+        REgimenFiscal = 3
+        TipoDestino = 4
+        TipoOrganizacionExenta = 5
+        AutoridadCompetente = 6
+        TipoCertificado = 7
+        TipoFactura = 8
+        CodigoAduana = 9
+        UnidadFiscal = 10
+        CodigosLenguaje = 12
+        CodigoConclusionGlobalRecepcionInterno = 16
+        AutoridadFiscal = 19
+        TiposGarate = 29
+        TiposOrigen = 30
+        UnidadTransporte = 35
+        CodigoProductoImpuestos = 36
+        CategoriaProductoVino = 38
+        ZonaDesarrolloVinicola = 40
+        TiposEnvio = 71
+        MediosTransporte = 97
+        CodigoPais = 108
+        CodigoConclusionGlobalRecepcion = 116
+        TipoEmbalaje = 117
+        CodigoCategoriaProductoVino = 138
+        OperacionVino = 141
+        CodigoRazonCancelacion = 143
+        CodigoRazonInsatisfaccion = 146
+        ModoTransporte = 167
+        ResponsableTransporte = 170
+        EpigrafeProducto = 201
+        CodigoNomenclaturaCombinada = 202
+        UnidadTransporteIntracomunitario = 350
+        CodigosSYNOLORExpedidor = 400
+    End Enum
+End Namespace
+
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoConciliacionBancaria
+        Automatico
+        Manual
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoCondicionAccion
+        Estructura
+        Ruta
+    End Enum
+End Namespace
+
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' An unnumbered member is one more than the member above it, and an explicit value restarts
+    ''' the count. The values 13, 23, 24, 27, 34, 35 and 42 to 69 are unused. Inserting two members
+    ''' above tcPagoConcesion would push tcTalon to 14 and make it collide.
+    ''' </summary>
+    Public Enum enumTipoContabilizacion
+        tcFacturaVenta
+        tcFacturaCompra
+        tcCobro
+        tcPago
+        tcRemesa
+        tcAmortizacion
+        tcCierreIva
+        tcGasto
+        tcCobroCambioAutomatico
+        tcCobroDevolucion
+        tcBajaElemento
+        tcVarios
+        tcTalon
+        tcPagoConcesion = 14
+        tcCompensacion
+        tcCSB43
+        tcRevision
+        tcRecalculoCortoPlazo
+        tcLeasing
+        tcCaja
+        tcRemesaPago
+        tcPasoInmaterial
+        ''' <summary>
+        ''' tcPlusvalia follows as 26, and tcReparto is pinned to 28, which leaves 27 free.
+        ''' </summary>
+        tcCobroEfectoRdo = 25
+        tcPlusvalia
+        tcReparto = 28
+        tcAlbaranVenta
+        tcAlbaranCompra
+        tcMovtoInput
+        tcMovtoOutput
+        tcMovtosManuales
+        tcAsientoPredeterminado = 36
+        tcRegularizacionDivisa
+        tcProductoEnCurso
+        tcSalidaMaterial
+        tcProductoTerminado
+        tcACProvision
+        ''' <summary>
+        ''' The count jumps from tcACProvision (41) to 70.
+        ''' </summary>
+        tcProtestoCheque = 70
+        tcCierreOF = 71
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoControlCuadroMando
+        TipoGrid
+        TipoGrafico
+        TipoReportService
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoCuestionarioRM
+        Normal
+        Abreviado
+        Pyme
+        Mixto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoDaa
+        UE
+        OI
+        EX
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoDato
+        Alfanumerico
+        Numerico
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 5, so an unset field holds 0, which names no member.
+    ''' </summary>
+    Public Enum enumTipoDetalle
+        tpCobroAtrasado = 1
+        tpPagoAtrasado = 2
+        tpCobroPeriodo = 3
+        tpPagoPeriodo = 4
+        tpRemesa = 5
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 6. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumTipoDocIdent
+        NIF = 1
+        NIFOperadorIntra = 2
+        Pasaporte = 3
+        DocOficialPais = 4
+        CertificiadoResiFiscal = 5
+        OtroDoc = 6
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoDocumento
+        tdTicket
+        tdFactura
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoDocumentoCreado
+        PedidoCompra
+        PedidoVenta
+        AlbaranCompra
+        AlbaranVenta
+        FacturaCompra
+        FacturaVenta
+        OrdenFabricacion
+        OfertaCompra
+        SolicitudCompra
+        AlbaranVentaAlquiler
+        ProgramaVenta
+        Articulo
+
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoEntrega
+        Anticipo
+        Fianza
+        Retencion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoEvaluacion
+        Caracteristica
+        CondicionEstructura
+        CondicionRuta
+        AccionEstructura
+        AccionRuta
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoExpedicion
+        tePedido
+        teObra
+        teAlquiler
+        teAlquilerCambioMaquina
+        teAlquilerRetorno
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoFactCompra
+        tfcNormal
+        tfcConcesion
+        tfcLeasing
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoFactura
+        tfNormal
+        tfObra
+        tfCertificacion
+        tfPromocionObra
+        tfPromocionObraFinal
+    End Enum
+End Namespace
+
+
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoFacturacionAlquiler
+        enumTFASinAlquiler
+        enumTFADiasNaturales
+        enumTFADiasLaborables
+        enumTFAMeses
+        enumTFAMesesDiasLaborables
+        enumTFAContador
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoFacturacionPromociones
+        PorLocal
+        PorCliente
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoFicheroTrans
+        tftPago
+        tftGasto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' tgInversion is pinned to 3, so 2 is unused and tgTodo is 4.
+    ''' </summary>
+    Public Enum enumTipoGasto
+        tgGasto
+        tgCompra
+        tgInversion = 3
+        tgTodo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoGeneracionApunte
+        Automatico
+        NoAutomatico
+    End Enum
+End Namespace
+
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered by position from 0 to 10. Adding a member anywhere but the end changes the meaning
+    ''' of stored numbers.
+    ''' </summary>
+    Public Enum enumTipoIVA
+        OperacionesInterioresCorrientes
+        OperacionesInterioresBienesInversion
+        OperacionesImportacionesCorrientes
+        OperacionesImportacionesBienesInversion
+        OperacionesIntracomunitariasCorrientes
+        OperacionesIntracomunitariasInversion
+        OperacionesInversionSujetoPasivo
+        OperacionesNoDeducibles
+        OperacionesCompensacionesAGP
+        OperacionesExportacion
+        OperacionesInversionSujetoPasivoInversion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoImporte
+        fvlImporteBruto
+        FvlImporteNeto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoImpresoPago
+        tipDomiciliacion
+        tipChequePorBanco
+        tipCheque
+        tipPagare
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoIncidencia
+        tcIncidencia
+        tcRechazo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' tltPorcentajeConcepto is 2 and tltTrabajoConcepto is 4, so 3 is unused. The two enums below
+    ''' reuse these numbers, so a value converts between the three by number only while all their
+    ''' numbers stay in step.
+    ''' </summary>
+    Public Enum enumTipoLineaTrabajo
+        tltTrabajo
+        tltCapitulo
+        tltPorcentajeConcepto
+        tltTrabajoConcepto = 4
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Uses the numbers of enumTipoLineaTrabajo without 2.
+    ''' </summary>
+    Public Enum enumTipoLineaTrabajoSinPorcentajes
+        tltTrabajo
+        tltCapitulo
+        tltTrabajoConcepto = 4
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoLineaTrabajoSoloPorcentajes
+        ''' <summary>
+        ''' Pinned to 2 so that it matches tltPorcentajeConcepto in enumTipoLineaTrabajo.
+        ''' </summary>
+        tltPorcentajeConcepto = 2
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoMarca
+        MarcaNumerica
+        MarcaTexto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' tmInventario to tmSalRealquiler are 0 to 13 by position. tmSalContraProyecto jumps to 31, so
+    ''' 14 to 30 are unused, and an unnumbered member added at the end would become 33.
+    ''' </summary>
+    Public Enum enumTipoMovimiento
+        tmInventario
+        tmEntAlbaranCompra
+        tmSalAlbaranVenta
+        tmEntFabrica
+        tmSalFabrica
+        tmEntTransferencia
+        tmSalTransferencia
+        tmEntAjuste
+        tmSalAjuste
+        tmEntSubcontratacion
+        tmSalSubcontratacion
+        tmCorreccion
+        tmSalContraActivos
+        tmSalRealquiler
+        tmSalContraProyecto = 31
+        tmActualizacionPrecioMedio = 32
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoMovimientoCaja
+        tmcSalida
+        tmcEntrada
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoObra
+        tpObra
+        tpalquiler
+        tpObraPromo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoOperacionIntra
+        enumTipoOperIntraA
+        enumTipoOperIntraB
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered by position from 0 to 19. An Exp member is not a fixed distance from its base
+    ''' member (Ordenes 0 and ExpOrdenes 10, Pedidos 3 and ExpPedidos 11), so one cannot be computed
+    ''' from the other by adding a constant.
+    ''' </summary>
+    Public Enum enumTipoOrigenPlanif
+        Ordenes
+        ComprasenCurso
+        ProgramasCompras
+        Pedidos
+        Almacen
+        Previsiones
+        Programas
+        SolicitudCompra
+        Obras
+        Mnto
+        ExpOrdenes
+        ExpPedidos
+        ExpPrevisiones
+        ExpProgramas
+        ExpObras
+        ExpMnto
+        PuntoPedido
+        ExpAlmacen
+        SolicitudTransferencia
+        ExpSolicitudTransferencia
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoPantallaAsiento
+        AsientoPredefinido
+        ModificarAsiento
+        AsientoNuevo
+        ModificarSimulacion
+        AsientoReparto
+        CopiarAsiento
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoPautaCalidad
+        tpcRecepcion
+        tpcProceso
+        tpcControlFinal
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoPlantilla
+        dcmdWord
+        dcmdExcel
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoPrecio
+        PrecioConfigurado
+        PrecioEstandar
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoPresup
+        PorCuenta
+        PorCentro
+        PorAgrupacion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoRemesa
+        RemesaAlCobro
+        RemesaAlDescuento
+        RemesaAnticipo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoRemesaConsulta
+        RemesaAlCobro
+        RemesaAlDescuento
+        RemesaAnticipo
+        Todo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoRetencion
+        troSobreBI
+        troSobreTotal
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoRevision
+        Puntual
+        Permanente
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoSalidaFicheroDeclaracion
+        FicheroPlanoFijo
+        FicheroXML
+        FicheroPlanoDelimitado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoTarifa
+        TarifaVenta
+        TarifaCompra
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoValor
+        Discreto
+        Continuo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumTipoValorAccion
+        ValorFijo
+        Formula
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Each value is how many units one step of the scale holds, so an amount is divided by it
+    ''' directly: 3,500,000 / Millones = 3.5, and 2,500 / Millares = 2.5. An unset field holds 0,
+    ''' which is not a member.
+    ''' </summary>
+    Public Enum enumUDMedidaNums
+        Unidades = 1
+        Millares = 1000
+        Millones = 1000000
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumUnidadPerioricidadReparto
+        Dia
+        Semana
+        Mes
+        Año
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumVerificarEDI
+        vediSinVerificar
+        vediUltimoAlb
+        vediCantidad
+        vediAcumula
+        vediAmbas
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' aFabricados is 0, so it is the unset value. aComprado is 1 and aTodos is 2, so the numbers
+    ''' do not follow the declaration order.
+    ''' </summary>
+    Public Enum enumaFabricadoComprado
+        aComprado = 1
+        aFabricados = 0
+        aTodos = 2
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumacDevolucionRealquiler
+        acdPendienteDevolucion
+        acdParcialmenteDevuelto
+        acdDevuelto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumaccEstado
+        accNoFacturado
+        accParcFacturado
+        accFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Here aclFacturado is 2 and aclParcFacturado is 1, the reverse of
+    ''' enumaclEstadoFacturaAuxiliar. Converting between the two by number turns a fully invoiced
+    ''' value into a partly invoiced one, so map them by name.
+    ''' </summary>
+    Public Enum enumaclEstadoFactura
+        aclNoFacturado
+        aclFacturado = 2
+        aclParcFacturado = 1
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered by position, so aclauxFacturado is 1 and aclauxParcFacturado is 2, unlike
+    ''' enumaclEstadoFactura.
+    ''' </summary>
+    Public Enum enumaclEstadoFacturaAuxiliar
+        aclauxNoFacturado
+        aclauxFacturado
+        aclauxParcFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumaclEstadoStock
+        aclNoActualizado
+        aclActualizado
+        aclSinGestion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumaclTipoLineaAlbaran
+        aclNormal
+        aclKit
+        aclComponente
+        aclSubcontratacion
+        aclRealquiler
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumacsTipoArticulo
+        acsCompra
+        acsFabrica
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumavcEstadoFactura
+        avcNoFacturado
+        avcParcFacturado
+        avcFacturado
+        avcNoFacturable
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumavlEstadoFactura
+        avlNoFacturado
+        avlParcFacturado
+        avlFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumavlEstadoStock
+        avlNoActualizado
+        avlActualizado
+        avlSinGestion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumavlTipoLineaAlbaran
+        avlNormal
+        avlKit
+        avlComponente
+        avlFantasma
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumbpTipoBalance
+        PorCuenta
+        PorCentroGestion
+        PorAgrupacion
+        PorPatrimonio
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 10 with none skipped. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumbpTipoColumna
+        Real = 1
+        Porcentaje = 2
+        VariacionRealAñoAnterior = 3
+        Acumulado = 4
+        VariacionRealAcumulado = 5
+        Presupuesto = 6
+        VariacionRealPresupuesto = 7
+        RealTributario = 8
+        VariacionRealTributario = 9
+        NotasMemoria = 10
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumbpTipoFecha
+        FechaApunte
+        FechaCierre
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumbpTipoInforme
+        PorMeses
+        Acumulado
+        Patrimonio
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumbpTipoMoneda
+        MonedaA
+        MonedaB
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumbpTipoPeriodo
+        PorPeriodo
+        PorFecha
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Starts at 1, so each value equals the month number that DateTime.Month returns: caMarzo is 3
+    ''' and caDiciembre is 12. The value 0 names no month.
+    ''' </summary>
+    Public Enum enumcaMesAño
+        caEnero = 1
+        caFebrero
+        caMarzo
+        caAbril
+        caMayo
+        caJunio
+        caJulio
+        caAgosto
+        caSeptiembre
+        caOctubre
+        caNoviembre
+        caDiciembre
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumcdTipoDireccion
+        cdDireccionEnvio
+        cdDireccionFactura
+        cdDireccionGiro
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumcentroTipoCentro
+        centroInterno
+        centroExterno
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumcpPeriodo
+        cpDia
+        cpSemana
+        cpMes
+        cpAño
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 5, so an unset field holds 0, which names no member.
+    ''' </summary>
+    Public Enum enumcvTipoVencimiento
+        cvFirma = 1
+        cvRecibo
+        cvLlaves
+        cvAnulacion
+        cvTrabajos
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumdTipoDiario
+        Contable
+        Analitico
+        Consolidacion
+        Exportacion
+        Borrado
+        ConsolidacionAnalitico
+        Eliminacion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfcbiOrigen
+        Compra
+        Venta
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfccEstado
+        fccNoContabilizado
+        fccContabilizado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfccTipoFactura
+        fccNormal
+        fccGasto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfclTipoGastoObra
+        enumfclMaterial
+        enumfclGastos
+        enumfclVarios
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfvcEstado
+        fvcNoContabilizado
+        fvcContabilizado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfvcFechaAlbaran
+        fvcUltima
+        fvcPrimera
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfvcFechaOperacion
+        Ninguno
+        PrimerAlbaran
+        UltimoAlbaran
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfvcTipoFactura
+        fvcNormal
+        fvcAnticipo
+        fvcFinal
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumfvlEstadoComision
+        fvlNoLiquidado
+        fvlLiquidado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' ogcFacturado is 1 and ogcNoFacturado is 0, so an unset field reads as not invoiced. A
+    ''' Boolean True converts to -1, not 1.
+    ''' </summary>
+    Public Enum enumgcFacturado
+        ogcFacturado = 1
+        ogcNoFacturado = 0
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' ogcPagado is 1 and ogcNoPagado is 0, so an unset field reads as not paid. A Boolean True
+    ''' converts to -1, not 1.
+    ''' </summary>
+    Public Enum enumgcPagado
+        ogcPagado = 1
+        ogcNoPagado = 0
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumiaAfectaFactura
+        iaNegativo
+        iaPositivo
+        iaNoAfecta
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupAlbaran
+        mcCliente
+        mcPedido
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupAlbaranObra
+        mcCliente
+        mcObra
+        mcObraTrabajo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupFactura
+        mcCliente
+        mcAlbaran
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupFacturaObra
+        mcSinAgrupar
+        mcCliente
+        mcObra
+        mcObraTrabajo
+        mcObraPedidoClte
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupOT
+        Cliente
+        OT
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupOTObra
+        mcCliente
+        mcObra
+        mcOrdenTrabajo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcAgrupPedido
+        mcCliente
+        mcPrograma
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' omcFacturado is 1 and omcNoFacturado is 0, so the unset value is omcNoFacturado.
+    ''' </summary>
+    Public Enum enummcFacturado
+        omcFacturado = 1
+        omcNoFacturado = 0
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcPeriodoFacturacion
+        mcDiaria
+        mcSemanal
+        mcQuincenal
+        mcMensual
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcTipoFacturacion
+        mcGeneral
+        mcAutoFacturacion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummcoAgrupFacturaVto
+        mcoSinAgrupar
+        mcoClienteFechaVto
+        mcoObraCliente
+        mcoObraTrabajo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummpAgrupAlbaran
+        mpProveedor
+        mpPedido
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummpAgrupFactura
+        mpProveedor
+        mpAlbaran
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enummpTipoFacturacion
+        mpGeneral
+        mpAutoFacturacion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumoOplvEstadoVto
+        OplvNoFacturado
+        OplvFacturado
+        OplvTodos
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocEstado
+        ocProyectado
+        ocComenzado
+        ocTerminado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocEstadoFactura
+        ocNoFacturado
+        ocParcFacturado
+        ocFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocFilterOptions
+        ocMyProjects
+        ocAllProjects
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocSegurosTipoImporte
+        ocImporteNeto
+        ocImporteBruto
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocdEstadoCliente
+        ecPendiente
+        ecActualizado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocdEstadoCompraVenta
+        ecvPendiente
+        ecvLanzado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocenEstado
+        ocenPendiente
+        ocenTerminado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumocenEstadoFactura
+        ocenNoFacturado
+        ocenFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumofEstado
+        ofePlanificada
+        ofeProgramada
+        ofeLanzada
+        ofeIniciada
+        ofeTerminada
+        ofeOfAnulada
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumofOrigen
+        orManual
+        orSolicitud
+        orObras
+        orMantenimiento
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 and 2. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumofParametrosEntrada
+        ofeUltimaOperacion = 1
+        ofeOfCompleta = 2
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 5. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumofParametrosSalida
+        ofsPrimeraOperacion = 1
+        ofsUltimaOperacion = 2
+        ofsOperacionEstructura = 3
+        ofsValeMaterial = 4
+        ofsOfCompleta = 5
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumofTipoControlEstructura
+        ofTodos
+        ofDescuentoMateriales
+        ofProductoTerminado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumofoTipoOrigen
+        ofoPedidoVenta
+        ofoStockPuntoPedido
+        ofoExplosionOrden
+        ofoPrevisionVenta
+        ofoObra
+        ofoMantenimiento
+        ofoPrograma
+        ofoSolicitudTransferencia
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumogEstadoFactura
+        ogNoFacturado
+        ogFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Starts at 1, so ogPorPartes is 2 and an unset field holds 0, which names no member.
+    ''' </summary>
+    Public Enum enumogTipoFacturacion
+        ogPorVencimientos = 1
+        ogPorPartes
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 3. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumomACalculoRiesgoCliente
+        omANoCalculoRiesgo = 1
+        omACalculoRiesgoPorObra
+        omACalculoRiesgoPorCliente
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 3. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumomATipoFacturacionAlquiler
+        omAPorVencimientos = 1
+        omAPorExpedicion
+        omAPorAlquiler
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumomEstado
+        omPendiente
+        omServido
+        omParcServido
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' omFacturado is 1 and omParcFacturado is 2. enumocEstadoFactura, enumavlEstadoFactura and
+    ''' enumotEstadoFactura use 1 for partly and 2 for fully invoiced, so convert between them by
+    ''' name, not by number.
+    ''' </summary>
+    Public Enum enumomEstadoFactura
+        omNoFacturado
+        omFacturado
+        omParcFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumomTipoFacturacion
+        omPorCantidad
+        omPorVencimientos
+        omPorExpedicion
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumomcActualizado
+        omcNoActualizado
+        omcActualizado
+        omcSinGestion
+        omcParcActualizado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumomcTipoMaterial
+        omcAlmacen
+        omcPedidoCompra
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumomodEstado
+        omodPendiente
+        omodTerminado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumomodEstadoFactura
+        omodNoFacturado
+        omodFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Starts at 1, so omodPorHoras is 2 and 0 names no member.
+    ''' </summary>
+    Public Enum enumomodTipoFacturacion
+        omodPorVencimientos = 1
+        omodPorHoras
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumopcEstado
+        opcPresupuestado
+        opcAceptado
+        opcRechazado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumoplEstado
+        oplNoVendido
+        oplReservado
+        oplVendido
+        oplVinculado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Uses the same member names and numbers, 0 to 3, as enumottfCadencia.
+    ''' </summary>
+    Public Enum enumoptvCadencia
+        ottfDia
+        ottfSemana
+        ottfMes
+        ottfAño
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumoptvTipoFactura
+        optvNormal
+        optvAnticipo
+        optvFinal
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' The values put red in the low byte (255 = &amp;HFF) and blue in the third byte (16711680 =
+    ''' &amp;HFF0000), the OLE/Win32 colour order. ColorTranslator.FromOle reads them in this order.
+    ''' Color.FromArgb would swap red and blue and leave the alpha at 0.
+    ''' </summary>
+    Public Enum enumorColor
+        orBlanco = 16777215
+        orRojo = 255
+        orAzul = 16711680
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumorTiempo
+        ortDias
+        ortHoras
+        ortMinutos
+        ortSegundos
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotEstado
+        otPendiente
+        otPlanificado
+        otComenzado
+        otTerminado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotEstadoFactura
+        otNoFacturado
+        otParcFacturado
+        otFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotFacturable
+        otNoFacturable
+        otFacturable
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' Numbered 1 to 4. The value 0 is not a member.
+    ''' </summary>
+    Public Enum enumotTipoFacturacion
+        otfPorVencimientos = 1
+        otfPorConceptos
+        otfPorUdsObra
+        otfPorAlquiler
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotTipoObra
+        otInterna
+        otExterna
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotaEstado
+        otaPlanificada
+        otaComenzada
+        otaTerminada
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotaPrioridad
+        otaBaja
+        otaMedia
+        otaAlta
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' otfFacturado is 1 and otfNoFacturado is 0, declared in that order. The unset value is
+    ''' otfNoFacturado.
+    ''' </summary>
+    Public Enum enumotfEstado
+        otfFacturado = 1
+        otfNoFacturado = 0
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotfEstadoCIVtos
+        otfvNoFacturado
+        otfvFacturado
+        otfvTodos
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotfTipoFactura
+        otfVencimientos
+        otfHorasMOD
+        otfGastos
+        otfAlquiler
+        otfMateriales
+        otfOrdenesTrabajo
+        otfAlbaranes
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumotoTipoVer
+        tpVerHoras
+        tpVerOperarios
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' otpComenzado is 1 and otpPlanificado is 2, the reverse of enumotEstado, where otPlanificado
+    ''' is 1 and otComenzado is 2. Compare or convert these two by name.
+    ''' </summary>
+    Public Enum enumotpEstado
+        otpPendiente
+        otpComenzado
+        otpPlanificado
+        otpTerminado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumottfCadencia
+        ottfDia
+        ottfSemana
+        ottfMes
+        ottfAño
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumottfClaseVencimiento
+        ottfMaterial
+        ottfMod
+        ottfCentro
+        ottfGasto
+        ottfVarios
+        ottfTrabajo
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    ''' <summary>
+    ''' ImporteTrabajo is 0 and SobreUltimoImporteGenerado is 2, so the value 1 has no member.
+    ''' </summary>
+    Public Enum enumottfCriterioGeneracion
+        ImporteTrabajo
+        SobreUltimoImporteGenerado = 2
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumovEstadoFactura
+        ovNoFacturado
+        ovFacturado
+    End Enum
+End Namespace
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+    Public Enum enumpaBaseCalculoLeasing
+        EnumpaBaseBCNoNominal
+        EnumpaBCNominal
+    End Enum
+End Namespace

@@ -1,0 +1,336 @@
+Option Strict On
+Namespace Cyrinex.Expertis.Business.BusinessEnum
+
+    Public Enum enumpaContadorFecha
+       Contador
+       Fecha
+    End Enum
+
+    Public Enum optaTipoDtos
+        optaDtoGeneral
+        optaDtoPorTipo
+        optaDtoPorFamilia
+    End Enum
+
+    Public Enum otaTipoDtos
+        otaDtoGeneral
+        otaDtoPorTipo
+        otaDtoPorTipoFamilia
+    End Enum
+
+    Public Enum otaTipoSeguros
+        otaSegGeneral
+        otaSegArticulo
+        otaSegPorTipo
+        otaSegPorTipoFamilia
+    End Enum
+
+    Public Enum optaTipo
+        optaPrecioArticulo
+        optaDescuentoPorFamilia
+        optaPorcentajeSeguro
+    End Enum
+
+    Public Enum otaTipo
+        otaPrecioArticulo
+        otaDescuentoPorFamilia
+        otaPorcentajeSeguro
+        otaTarifa
+        otaExcesoContadores
+    End Enum
+
+    Public Enum otaTipoCalcSeg
+        Porcentaje
+        ImporteFijo
+        PrecioUdFactAlquiler
+    End Enum
+
+    Public Enum opccEstadoCivil
+        opccSoltero
+        opccSoltera
+        opccCasado
+        opccCasada
+        opccSeparado
+        opccSeparada
+        opccDivorciado
+        opccDivorciada
+        opccViudo
+        opccViuda
+        opccOtros
+    End Enum
+
+    Public Enum opccRegimen
+        opccGananciales
+        opccSepBienes
+        ''' <summary>
+        ''' opccOtros is 2 here but 10 in opccEstadoCivil, so the two members share a name but not a
+        ''' value.
+        ''' </summary>
+        opccOtros
+    End Enum
+
+    Public Enum enumpceEstado
+        pcePresupuestado
+        pceAceptado
+        pceRechazado
+    End Enum
+
+
+    Public Enum enumpceTipoCoste
+        pceSimulacion
+        pcePresupuesto
+    End Enum
+
+    Public Enum enumpceFuente
+        pceArticulo
+        pcePreSim
+    End Enum
+
+    Public Enum enumstdCriterioValoracion
+        stdPrecioEstandar
+        stdCritValArticulo
+    End Enum
+
+    Public Enum enumstdUdTiempo
+        Dias
+        Horas
+        Minutos
+        Segundos
+    End Enum
+
+    Public Enum enumplEstadoLinea
+        plNoConfirmada
+        plConfirmada
+    End Enum
+
+    Public Enum enumtoTipoOT
+        Correctivo
+        Preventivo
+        Inversiones
+        Control
+        Resto
+    End Enum
+
+    Public Enum enumtcdiTipoCoste
+        tcdiDirecto
+        tcdiIndirecto
+    End Enum
+
+    Public Enum enumtcfvTipoCoste
+        tcfvFijo
+        tcfvVariable
+    End Enum
+
+    Public Enum enumtfSexo
+        tfHombre
+        tfMujer
+    End Enum
+
+    Public Enum enumtfEstadoCivil
+        tfSoltero
+        tfCasado
+        tfDivorciado
+        tfViudo
+    End Enum
+
+    ''' <summary>
+    ''' Values run -2, -1, 0, 1, so the two negative results sit below zero and an unset variable
+    ''' reads as stkRCError (0) rather than as success.
+    ''' </summary>
+    Public Enum enumstkResultadoCierre
+        stkRCPrecioCeroNegativo = -2
+        stkRCStockNegativo
+        stkRCError
+        stkRCPasoTerminado
+    End Enum
+
+    Public Enum enumpclEstado
+        pclpedido
+        pclparcservido
+        pclservido
+        pclCerrado
+    End Enum
+
+    Public Enum enumpvlEstado
+        pvlPedido
+        pvlParcServido
+        pvlServido
+        pvlCerrado
+    End Enum
+
+    Public Enum enumpvcEstado
+        pvcPrograma
+        pvcPedido
+    End Enum
+
+    Public Enum enumpvcPrioridad
+        pvcBaja
+        pvcMedia
+        pvcAlta
+    End Enum
+
+    Public Enum enumtaTipoAnalitica
+        Diario
+        AsientoPredeterminado
+        AsientoNuevo
+    End Enum
+
+    Public Enum enumtbTipo
+        AcumulaSaldo
+        SumaSaldoDeIdentificador
+        Texto
+        AcumulaSaldoPositivo
+        Interrogante
+        AcumulaSaldoDebe
+        AcumulaSaldoHaber
+        MuestraDetalle
+        AcumulaSaldoPatrimonio
+        ImporteCambioPatrimonio
+        SumaSaldoDeIdentificadorPatrim
+    End Enum
+
+    Public Enum enumstkValoracionFIFO
+        stkVFOrdenarPorFecha
+        stkVFOrdenarPorMvto
+    End Enum
+
+    Public Enum enumtaValoracion
+        taPrecioEstandar
+        taPrecioFIFOFecha
+        taPrecioFIFOMvto
+        taPrecioMedio
+        taPrecioUltCompra
+    End Enum
+
+    ''' <summary>
+    ''' Numbering starts at 1, so the default value 0 of an unset variable matches no member.
+    ''' </summary>
+    Public Enum enumtaValoracionSalidas
+        taRecalcular = 1
+        taMantenerPrecio = 2
+    End Enum
+
+    ''' <summary>
+    ''' Values here differ from enumtaValoracion for the same names (taPrecioFIFOFecha is 0 here and
+    ''' 1 there), so convert between the two by name, not by integer.
+    ''' </summary>
+    Public Enum enumtaValoracionDetalle
+        taPrecioFIFOFecha
+        taPrecioFIFOMvto
+        taPrecioMedio
+        taPrecioStockFecha
+    End Enum
+
+    Public Enum enumpdTipoDireccion
+        pdDireccionPedido
+        pdDireccionFactura
+        pdDireccionPago
+    End Enum
+
+    ''' <summary>
+    ''' scNinguno is -1, so an unset variable defaults to scSolicitado (0), not to scNinguno.
+    ''' </summary>
+    Public Enum enumscEstado
+        scNinguno = -1
+        scSolicitado
+        scSolicitaOferta
+        scPedido
+        scDenegada
+        scCerrada
+    End Enum
+
+    Public Enum enumprtTipoParametro
+        prtBoolean
+        prtString
+        prtDate
+        prtInteger
+        prtDouble
+        prtEnumerado
+        prtEntidad
+    End Enum
+
+    Public Enum enumrControlProduccion
+        rNo
+        rSi
+    End Enum
+
+
+    ''' <summary>
+    ''' The first five members and MuestraDetalle have the same values as in enumtbTipo (0 to 4, and
+    ''' 7). Values 5 and 6 are left unused because enumtbTipo gives them to AcumulaSaldoDebe and
+    ''' AcumulaSaldoHaber.
+    ''' </summary>
+    Public Enum enumtbTipoDeclaracion
+        AcumulaSaldo
+        SumaSaldoDeIdentificador
+        Texto
+        AcumulaSaldoPositivo
+        Interrogante
+        ''' <summary>
+        ''' Every later member counts up from 7: DatosPresentacion is 8, and so on up to EncodingXML
+        ''' at 29. Inserting a member shifts all later values.
+        ''' </summary>
+        MuestraDetalle = 7
+        DatosPresentacion
+        DatosTablaGeneral
+        Funcion
+        Bucle
+        Definicion
+        Totales
+        TotalesVista
+        BucleVista
+        EncabezadoXML
+        RaizXML
+        SubBucle
+        SubBucleVista
+        BucleVistaAtributoDAA
+        SubBucleVistaAtributoDAA
+        EncabezadoXMLAtributoDAA
+        RaizXMLContenido
+        EncabezadoXMLContenido
+        BucleDatosAnterior
+        DefinicionAtributoDAA
+        DefinicionAtributoXML
+        BucleXMLInfinito
+        EncodingXML
+    End Enum
+
+    Public Enum enumtrTipoOperacion
+        trInterna
+        trExterna
+    End Enum
+
+    Public Enum enumtvcEstadoTransporte
+        tvcEnCurso
+        tvcCerrada
+    End Enum
+
+    Public Enum enumtrTiempo
+        trtDias
+        trtHoras
+        trtMinutos
+        trtSegundos
+    End Enum
+
+    Public Enum enumtpTipoPrevision
+        tpPorArticulo
+        tpPorCliente
+        tpArticuloCliente
+        tpZona
+        tpClienteTipoFamiliaSubFamilia
+        tpClienteTipoFamiliaSubFamiliaFormato
+    End Enum
+
+    Public Enum enumpcEstadoPrograma
+
+        pcNoActivo
+        pcActivo
+
+    End Enum
+    Public Enum enumtpmTipoMovimiento
+        tpmInventario
+        tpmOutput
+        tpmInput
+    End Enum
+
+End Namespace

@@ -1,0 +1,73 @@
+Partial Class MntoAseguradora
+    Inherits Cyrinex.Expertis.Engine.UI.GridMnto
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
+    'Puede modificarse utilizando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim GridEXLayout1 As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MntoAseguradora))
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.suspendlayout()
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Toolbar
+        '
+        Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+        '
+        'MenuBar
+        '
+        Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+        Me.MenuBar.Size = New System.Drawing.Size(544, 26)
+        '
+        'MainPanel
+        '
+        Me.MainPanel.Size = New System.Drawing.Size(296, 269)
+        '
+        'Grid
+        '
+        Me.Grid.DataSource = Nothing
+        GridEXLayout1.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+        Me.Grid.DesignTimeLayout = GridEXLayout1
+        Me.Grid.EditorsControlStyle.ButtonAppearance = Janus.Windows.GridEX.ButtonAppearance.Regular
+        Me.Grid.EntityName = "Aseguradora"
+        Me.Grid.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Grid.PrimaryDataFields = "IDAseguradora"
+        Me.Grid.SecondaryDataFields = "IDAseguradora"
+        Me.Grid.Size = New System.Drawing.Size(296, 269)
+        Me.Grid.ViewName = "tbMaestroAseguradora"
+        '
+        'MntoAseguradora
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(544, 357)
+        Me.EntityName = "Aseguradora"
+        Me.Name = "MntoAseguradora"
+        Me.NavigationFields = "IDAseguradora"
+        Me.ViewName = "tbMaestroAseguradora"
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ResumeLayout(False)
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,70 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class MntoConcepto
+    Inherits Cyrinex.Expertis.Engine.UI.GridMnto
+
+    'Descartar invalidaciones del formulario para limpiar la lista de componentes.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
+    'Puede modificarse usando el Diseñador de Windows Forms. 
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MntoConcepto))
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.suspendlayout()
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Toolbar
+        '
+        Me.Toolbar.Size = New System.Drawing.Size(465, 28)
+        '
+        'MenuBar
+        '
+        Me.MenuBar.Location = New System.Drawing.Point(0, 28)
+        Me.MenuBar.Size = New System.Drawing.Size(544, 26)
+        '
+        'MainPanel
+        '
+        Me.MainPanel.Size = New System.Drawing.Size(512, 269)
+        '
+        'Grid
+        '
+        Grid_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
+        Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
+        Me.Grid.EntityName = "Concepto"
+        Me.Grid.SecondaryDataFields = ""
+        Me.Grid.Size = New System.Drawing.Size(512, 269)
+        Me.Grid.ViewName = "tbMaestroConcepto"
+        '
+        'MntoConcepto
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(544, 357)
+        Me.EntityName = "Concepto"
+        Me.Name = "MntoConcepto"
+        Me.NavigationFields = "IDConcepto"
+        Me.ViewName = "tbMaestroConcepto"
+        CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ResumeLayout(False)
+        CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,7 @@
+Partial Class DSTClavesImplicadas
+
+    Partial Public Class CAMPOSDataTable
+
+    End Class
+
+End Class

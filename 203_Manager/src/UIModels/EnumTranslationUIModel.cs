@@ -1,0 +1,108 @@
+using System;
+using Cyrinex.Lornezo.Engine.DataObjects;
+using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Manager.Models;
+
+namespace Manager.UIModels
+{
+	/// <summary>
+	/// Translation of one enumeration member into one language. It can exist with no record yet;
+	/// the language, enum name and member passed in are kept so a record can be created on the
+	/// first non-empty edit.
+	/// </summary>
+	public class EnumTranslationUIModel : TranslationUIModel
+	{
+        private string _emptyTranslationEnumName;
+        private string _emptyTranslationEnumMember;
+
+        /// <summary>
+        /// Used when no translation exists yet; Data stays null until a translation is typed.
+        /// </summary>
+        public EnumTranslationUIModel(Guid LanguageId, string enumName, string enumMember)
+            : base(null)
+        {
+            _emptyTranslationLanguageId = LanguageId;
+            _emptyTranslationEnumName = enumName;
+            _emptyTranslationEnumMember = enumMember;
+        }
+
+        public EnumTranslationUIModel(IDataObject data)
+            : base(data)
+        {
+            Data = data;
+        }
+
+        public EnumerateTraslation EnumerateTraslation { get { return Data as EnumerateTraslation; } }
+
+        public override Guid LanguageId
+        {
+            get
+            {
+                if (EnumerateTraslation != null)
+                    return EnumerateTraslation.IDIdioma;
+                else
+                    return _emptyTranslationLanguageId;
+            }
+        }
+
+        public string EnumName
+        {
+            get
+            {
+                if (EnumerateTraslation != null)
+                    return EnumerateTraslation.NombEnum;
+                else
+                    return _emptyTranslationEnumName;
+            }
+        }
+
+        private string EnumMember
+        {
+            get
+            {
+                if (EnumerateTraslation != null)
+                    return EnumerateTraslation.NombMiembro;
+                else
+                    return _emptyTranslationEnumMember;
+            }
+        }
+
+        public override string Translation
+        {
+            get
+            {
+                if (EnumerateTraslation != null)
+                    return EnumerateTraslation.Traduccion;
+                else
+                    return string.Empty;
+            }
+            set
+            {
+                // Only a record that is already stored gets edited in place; a New record takes
+                // the else branch and a fresh record replaces it.
+                if (EnumerateTraslation != null && EnumerateTraslation.State != DataObjectState.New)
+                {
+                    EnumerateTraslation.Traduccion = value;
+                    // Clearing an existing translation to exactly an empty string deletes the
+                    // record from the repository; null is written without a delete.
+                    if (value == string.Empty)
+                        ModelRepository.DeleteModel(Data);
+                }
+                else if (!string.IsNullOrEmpty(value))
+                {
+                    // Builds the record from the values held by the empty model, so these keys
+                    // must have been given to the first constructor.
+                    EnumerateTraslation enumTraslation = ModelRepository.GetNewModel<EnumerateTraslation>();
+                    enumTraslation.IDIdioma = LanguageId;
+                    enumTraslation.NombEnum = EnumName;
+                    enumTraslation.NombMiembro = EnumMember;
+                    enumTraslation.Traduccion = value;
+
+                    Data = enumTraslation;             
+                }
+
+                NotifyDataChanged(() => Translation);
+            }
+        } 
+	}
+}

@@ -1,0 +1,24 @@
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+
+''' <summary>
+''' Business entity over tbEDIFormatoLineas; it adds no tasks to those of the base class.
+''' </summary>
+Public Class EDIFormatoLineas
+
+    Inherits BusinessHelper
+
+#Region " Constantes "
+
+    Private Const cnEntidad As String = "tbEDIFormatoLineas"
+
+#End Region
+
+
+    Public Sub New()
+        MyBase.New(cnEntidad)
+    End Sub
+
+End Class
