@@ -16,7 +16,6 @@ using System.Reflection;
 using System.Resources;
 using Cyrinex.Expertis.Engine.LicenseContent;
 using Cyrinex.Expertis.Engine.BE.License;
-using Cyrinex.Expertis.Engine.Security;
 using System.Linq;
 using System.Security.Cryptography;
 using System.Text;
@@ -28,6 +27,9 @@ using System.Text.RegularExpressions;
 
 namespace Cyrinex.Expertis.Engine.BE
 {
+    // The system table GlobalLayout, not the client-side Engine.GlobalLayout of the same name.
+    using GlobalLayout = Cyrinex.Expertis.Engine.SystemDataObjects.GlobalLayout;
+
     [Transactional(UpdateSessionLastUse = false)]
     public class ApplicationService : ContextBoundObject
     {
@@ -178,7 +180,7 @@ namespace Cyrinex.Expertis.Engine.BE
             ReportExecutionMode reportMode = appCfg.ReportExecutionMode;
             bool useFastData = true;
 
-            if (((int)sessionInfo & (int)SessionInfo.Login) != 0)
+            if (((int)sessionInfo & (int)SessionInfo.UserMenus) != 0)
             {
                 DataSet dataSet = AdminData.GetUserMenuPrograms(token.UserID);
                 menuPrograms = dataSet.Tables[0];
@@ -206,11 +208,11 @@ namespace Cyrinex.Expertis.Engine.BE
                     {
                         sessionIdleTimeout = (int)row["SessionIdleTimeout"];
                     }
-                    if ((UseReportServiceValue)row["UseReportService"] != UseReportServiceValue.Undefined)
+                    if ((UseReportServiceValue)row["UseReportService"] != UseReportServiceValue.Default)
                     {
                         useReportService = (UseReportServiceValue)row["UseReportService"];
                     }
-                    if ((ReportExecutionMode)row["ReportExecutionMode"] != ReportExecutionMode.Undefined)
+                    if ((ReportExecutionMode)row["ReportExecutionMode"] != ReportExecutionMode.Default)
                     {
                         reportMode = (ReportExecutionMode)row["ReportExecutionMode"];
                     }
@@ -224,7 +226,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 enums = GetEnums();
             }
 
-            if (((int)sessionInfo & (int)SessionInfo.BusinessVersion) != 0)
+            if (((int)sessionInfo & (int)SessionInfo.BusinessVersions) != 0)
             {
                 businessVersion = this.GetBusinessVersion();
             }
@@ -357,8 +359,8 @@ namespace Cyrinex.Expertis.Engine.BE
                 {
                     fieldRestriction |= (FieldRestriction)security.FieldSecurity[columnName];
                 }
-                FieldRestriction fieldSecurity = fieldRestriction & FieldRestriction.CanView;
-                if (fieldSecurity == FieldRestriction.Undefined)
+                FieldRestriction fieldSecurity = fieldRestriction & FieldRestriction.DenyRead;
+                if (fieldSecurity == FieldRestriction.None)
                 {
                     fieldSecurity = fieldRestriction;
                 }
@@ -693,7 +695,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 SessionLoginLoadBalanceCaller(token);
             }
 
-            LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.SuccesfulLogin, token.Token);
+            LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.Success, token.Token);
 
             return token;
         }
@@ -730,17 +732,17 @@ namespace Cyrinex.Expertis.Engine.BE
                 DataRow row = tableUser.Rows[0];
                 if ((bool)row["Locked"])
                 {
-                    LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.UserLocked, null);
+                    LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.LockedUser, null);
                     throw new SystemException("El usuario " + authentication.UserName + " está bloqueado.");
                 }
 
                 if (!row.IsNull("ExpirationDate") && (DateTime)row["ExpirationDate"] < DateTime.Now)
                 {
-                    LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.UserExpired, null);
+                    LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.ExpiredUser, null);
                     throw new SystemException("El periodo de validez del usuario " + authentication.UserName + " ha finalizado. Contacte con nuestro servicio técnico si necesita más información.");
                 }
 
-                if (authentication.Authentication == AuthenticationMode.Expertis)
+                if (authentication.Authentication == AuthenticationMode.ExpertisAuthentication)
                 {
                     string sPwd;
                     sPwd = AdminData.Encrypt(authentication.Pwd);
@@ -748,7 +750,7 @@ namespace Cyrinex.Expertis.Engine.BE
                     if (sPwd.CompareTo(row["Pwd"].ToString()) != 0)
                     {
                         AdminData.RegisterBadLogin((Guid)row["IDUsuario"]);
-                        LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.WrongPwd, null);
+                        LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.BadPassword, null);
                         throw new SystemException("La contraseña introducida no es correcta.");
                     }
 
@@ -772,7 +774,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 AdminData.CopyLoginData(token, row);
                 AppConfig appCfg = AdminData.GetAppConfig();
 
-                if (appCfg.Authentication == AuthenticationMode.Expertis &
+                if (appCfg.Authentication == AuthenticationMode.ExpertisAuthentication &
                     appCfg.PwdExpireDays > 0 && !row.IsNull("LastPwdChange"))
                 {
                     token.MustChangePwd = DateTime.Today.Subtract((DateTime)row["LastPwdChange"]).Days >= appCfg.PwdExpireDays;
@@ -785,7 +787,7 @@ namespace Cyrinex.Expertis.Engine.BE
             }
             else
             {
-                LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.UserNotFound, null);
+                LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.BadUser, null);
                 throw new SystemException("No existe el usuario " + authentication.UserName + " en la Base de Datos de Sistema.");
             }
         }
@@ -801,7 +803,7 @@ namespace Cyrinex.Expertis.Engine.BE
 
             if (entCtrol.Rows.Count == 0)
             {
-                LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.EnterpriseCodeNotExist, null);
+                LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.BadEnterprise, null);
                 throw new SystemException("El código de empresa es incorrecto. Contacte con nuestro servicio técnico si necesita más información.");
             }
             else
@@ -809,19 +811,19 @@ namespace Cyrinex.Expertis.Engine.BE
                 DataRow row = entCtrol.Rows[0];
                 if (!row.IsNull("ExpirationDate") && ((DateTime)row["ExpirationDate"] <= DateTime.Now))
                 {
-                    LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.EnterpriseDown, null);
+                    LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.ExpiredEnterprise, null);
                     throw new SystemException("La instalación se ha dado de baja. Contacte con nuestro servicio técnico si necesita más información.");
                 }
                 else if (row.IsNull("ContractDate") || (((DateTime)row["ContractDate"]) > DateTime.Now))
                 {
                     if (!row.IsNull("TrialExpirationDate") && ((DateTime)row["TrialExpirationDate"] <= DateTime.Now))
                     {
-                        LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.EnterpriseDown, null);
+                        LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.ExpiredEnterprise, null);
                         throw new SystemException("Ha finalizado el periodo de prueba de la aplicación. Contacte con nuestro servicio técnico si necesita más información.");
                     }
                     else if (!row.IsNull("ContractDate") && ((DateTime)row["ContractDate"]) > DateTime.Now)
                     {
-                        LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.EnterpriseDown, null);
+                        LogAccess(productId, authentication.UserName, machine, applicationName, AccessStatus.ExpiredEnterprise, null);
                         throw new SystemException("La aplicación aún no está disponible. Contacte con nuestro servicio tócnico si necesita más información.");
                     }
                 }
@@ -1141,12 +1143,12 @@ namespace Cyrinex.Expertis.Engine.BE
 
         #region Advanced Search
 
-        public AdvancedSearchInfo GetAdvancedSearchInfo(string entityName, AdvSearchBehaviourMode advSearchBehaviour = AdvSearchBehaviourMode.Normal, string sentence = null)
+        public AdvancedSearchInfo GetAdvancedSearchInfo(string entityName, AdvSearchBehaviourMode advSearchBehaviour = AdvSearchBehaviourMode.AdvancedSearh, string sentence = null)
         {
             AdvancedSearchInfo advSearchInfo;
             EntityInfo entityInfo = AdminData.GetEntityInfo(entityName);
 
-            if (advSearchBehaviour == AdvSearchBehaviourMode.Normal)
+            if (advSearchBehaviour == AdvSearchBehaviourMode.AdvancedSearh)
             {
                 DataEngine engine = new DataEngine();
                 DataTable dtData = engine.RetrieveData(entityInfo.AdvancedSearchSql, null, FilterItem.Empty, null, true);
@@ -1196,7 +1198,7 @@ namespace Cyrinex.Expertis.Engine.BE
                         advSearchInfo[(string)rowUserFilter["DescCampo"]].FilterOrder = nroFilterOrder;
 
                         if (rowUserFilter.IsNull("Operador"))
-                            advSearchInfo[(string)rowUserFilter["DescCampo"]].FilterOperator = ASearchFilterOperator.Undefined;
+                            advSearchInfo[(string)rowUserFilter["DescCampo"]].FilterOperator = ASearchFilterOperator.None;
                         else
                             advSearchInfo[(string)rowUserFilter["DescCampo"]].FilterOperator = (ASearchFilterOperator)rowUserFilter["Operador"];
                     }
@@ -1291,7 +1293,7 @@ namespace Cyrinex.Expertis.Engine.BE
 
             foreach (AdvancedSearchField fld in advSearchInfo.Values)
             {
-                object oOpede = fld.FilterOperator == ASearchFilterOperator.Undefined ? DBNull.Value : (object)fld.FilterOperator;
+                object oOpede = fld.FilterOperator == ASearchFilterOperator.None ? DBNull.Value : (object)fld.FilterOperator;
                 AdminData.ExecuteNonQuery("UpdateAdvancedSearchInfo", true, advSearchInfo.EntityID, usuarioID, fld.ID, fld.FilterOrder, oOpede, fld.ResultOrder);
             }
         }
@@ -1467,7 +1469,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 {
                     ProfileFilterReport profileFilter = null;
 
-                    if (report.ReportType != ReportType.Graphic & report.Entity.Len() != 0)
+                    if (report.ReportType != ReportType.FilterLess & report.Entity.Len() != 0)
                     {
                         profileFilter = GetProfileFilterReport(report.Entity, document.Database.Tables[0].Location);
 
@@ -1537,7 +1539,7 @@ namespace Cyrinex.Expertis.Engine.BE
         private byte[] SerializeReport(ReportDocument document, ReportExecutionMode reportMode)
         {
             Stream reportStream = null;
-            if (reportMode == ReportExecutionMode.Word)
+            if (reportMode == ReportExecutionMode.LightClient)
             {
                 reportStream = document.ExportToStream(ExportFormatType.PortableDocFormat);
             }

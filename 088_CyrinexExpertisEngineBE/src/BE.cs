@@ -6,7 +6,6 @@ using System.Runtime.Remoting.Messaging;
 using System.Runtime.Remoting.Contexts;
 using Cyrinex.Expertis.Engine.BE.Alerts;
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
-using Cyrinex.Expertis.Engine.Data;
 using Cyrinex.Expertis.Engine.DAL;
 using System.Threading;
 

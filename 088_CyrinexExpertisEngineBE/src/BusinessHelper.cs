@@ -7,7 +7,6 @@ using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
 using Cyrinex.Expertis.Engine.DAL;
 using Cyrinex.Expertis.Engine.BE.Alerts;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
-using Cyrinex.Expertis.Engine.BE.BusinessRulesEvents;
 
 namespace Cyrinex.Expertis.Engine.BE
 {
@@ -209,9 +208,9 @@ namespace Cyrinex.Expertis.Engine.BE
         /// </summary>
         public BusinessData BusinessRules(BusinessCallData data)
         {
-            foreach (var element in data.NewData)
+            foreach (System.Collections.DictionaryEntry element in data.NewData)
             {
-                data.CurrentData = ApplyBusinessRule(element.Key, element.Value, data.CurrentData, data.Context);
+                data.CurrentData = ApplyBusinessRule((string)element.Key, element.Value, data.CurrentData, data.Context);
                 if (data.CurrentData != null && data.CurrentData.ContainsKey(element.Key))
                 {
                     data.CurrentData[element.Key] = element.Value;

@@ -1,6 +1,6 @@
 using System;
 using System.Collections.Generic;
-using Cyrinex.Expertis.Engine.Global;
+using static Cyrinex.Expertis.Engine.Global;
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
 
 namespace Cyrinex.Expertis.Engine.BE

@@ -18,7 +18,7 @@ namespace Cyrinex.Expertis.Engine.BE
     {
         public void ResetCache(CacheType cacheType)
         {
-            ResetCache(cacheType, ServerLocation.AllServers);
+            ResetCache(cacheType, ServerLocation.ServerFarm);
         }
 
         public void ResetCache(CacheType cacheType, ServerLocation serverLocation)
@@ -28,7 +28,7 @@ namespace Cyrinex.Expertis.Engine.BE
             //que las dos maquinas sean consistentes, si esto no es asi hay que llamar
             //al metodo ResetCache de la(s) otra(s) machina(s).
 
-            if (serverLocation == ServerLocation.AllServers)
+            if (serverLocation == ServerLocation.ServerFarm)
             {
                 this.ResetCacheLoadBalanceServer(cacheType);
             }

@@ -56,24 +56,24 @@ namespace Cyrinex.Expertis.Engine.BE
                 goToData = CheckNavigationFields(action, retrieveDataObject, goToData, valueToFind);
                 // The NotRetrieveMain flag skips the main table entirely, but related tables are
                 // still read, those in Filter mode among them.
-                if ((retrieveDataObject.Restriction & FunctionalityRestriction.NotRetrieveMain) <= 0)
+                if ((retrieveDataObject.Restriction & EntityRestriction.DenyRead) <= 0)
                 {
                     primaryTableData = RetrievePrimaryTable(action, retrieveDataObject, profile, goToData);
 
                     if (logRequired)
                     {
-                        this.LogEntityAccess(action, retrieveDataObject.EntityName, retrieveDataObject.Name, primaryTableData, goToData, EntityAccessMode.Select);
+                        this.LogEntityAccess(action, retrieveDataObject.EntityName, retrieveDataObject.Name, primaryTableData, goToData, EntityAccessMode.Read);
                     }
 
                     // A GoTo that finds nothing is reported as an error. Other navigation on an
                     // empty result returns just the empty main table, without related data. AddNew
                     // keeps going so that related tables come back for a blank form.
-                    if (action == DataProviderActions.GoTo && primaryTableData.Rows.Count == 0)
+                    if (action == DataProviderActions.GoRecord && primaryTableData.Rows.Count == 0)
                     {
                         ApplicationService.GenerateError("No se ha encontrado ningún registro");
                     }
 
-                    if (primaryTableData.Rows.Count == 0 && action != DataProviderActions.AddNew)
+                    if (primaryTableData.Rows.Count == 0 && action != DataProviderActions.SchemaOnly)
                     {
                         primaryTableData.TableName = retrieveDataObject.Name;
                         moreData.Add(primaryTableData);
@@ -98,11 +98,11 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 foreach (RelatedData relatedData in retrieveDataObject.RetrieveRelatedInfo)
                 {
-                    if ((relatedData.Restriction & FunctionalityRestriction.NotRetrieveMain) <= 0)
+                    if ((relatedData.Restriction & EntityRestriction.DenyRead) <= 0)
                     {
                         // Filter-mode relations do not depend on the main record. Linked relations
                         // need a current main row and their key fields.
-                        if (relatedData.RelationMode == RelationMode.Filter || ((businessData != null) && (relatedData.PrimaryDataFields != null)))
+                        if (relatedData.RelationMode == RelationMode.NoRelation || ((businessData != null) && (relatedData.PrimaryDataFields != null)))
                         {
                             DataTable relatedDataTable = this.RetrieveRelationTable(relatedData, businessData, profile, retrieveDataObject.Name);
                             if (relatedDataTable != null)
@@ -144,7 +144,7 @@ namespace Cyrinex.Expertis.Engine.BE
             if (retrieveDataObject.ViewName.Len() != 0 | retrieveDataObject.EntityName.Len() != 0)
             {
                 goToData = CheckNavigationFields(action, retrieveDataObject, goToData, valueToFind);
-                if ((retrieveDataObject.Restriction & FunctionalityRestriction.NotRetrieveMain) <= 0)
+                if ((retrieveDataObject.Restriction & EntityRestriction.DenyRead) <= 0)
                 {
                     primaryTableData = RetrievePrimaryTable(action, retrieveDataObject, profile, goToData);
                     // This path has no early exit for an empty result, so related tables are still
@@ -156,10 +156,10 @@ namespace Cyrinex.Expertis.Engine.BE
 
                     if (logRequired)
                     {
-                        this.LogEntityAccess(action, retrieveDataObject.EntityName, retrieveDataObject.Name, primaryTableData, goToData, EntityAccessMode.Select);
+                        this.LogEntityAccess(action, retrieveDataObject.EntityName, retrieveDataObject.Name, primaryTableData, goToData, EntityAccessMode.Read);
                     }
 
-                    if (action == DataProviderActions.GoTo && primaryTableData.Rows.Count == 0)
+                    if (action == DataProviderActions.GoRecord && primaryTableData.Rows.Count == 0)
                     {
                         ApplicationService.GenerateError("No se ha encontrado ningún registro");
                     }
@@ -176,9 +176,9 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 foreach (RelatedData relatedData in retrieveDataObject.RetrieveRelatedInfo)
                 {
-                    if ((relatedData.Restriction & FunctionalityRestriction.NotRetrieveMain) <= 0)
+                    if ((relatedData.Restriction & EntityRestriction.DenyRead) <= 0)
                     {
-                        if (relatedData.RelationMode == RelationMode.Filter || ((businessData != null) && (relatedData.PrimaryDataFields != null)))
+                        if (relatedData.RelationMode == RelationMode.NoRelation || ((businessData != null) && (relatedData.PrimaryDataFields != null)))
                         {
                             this.RetrieveRelationTable(relatedData, businessData, profile, retrieveDataObject.Name, serializer);
                         }
@@ -271,23 +271,23 @@ namespace Cyrinex.Expertis.Engine.BE
                 // a delete, it moves to the record after the deleted key. After a save that
                 // returned data, it goes to the saved key. When there was no main table, it
                 // requeries.
-                DataProviderActions action = DataProviderActions.LastRecord;
-                if (retrieveDataObject.RequeryRecords == RequeryMode.Default)
+                DataProviderActions action = DataProviderActions.GoLast;
+                if (retrieveDataObject.RequeryRecords == RequeryMode.ActiveRecord)
                 {
                     if (dtUpdate != null)
                     {
                         if (rowState == DataRowState.Deleted)
                         {
-                            action = DataProviderActions.NextRecord;
+                            action = DataProviderActions.GoNext;
                         }
                         else
                         {
-                            action = DataProviderActions.GoTo;
+                            action = DataProviderActions.GoRecord;
                         }
                     }
                     else
                     {
-                        action = DataProviderActions.Requery;
+                        action = DataProviderActions.Refresh;
                     }
                 }
 
@@ -315,23 +315,23 @@ namespace Cyrinex.Expertis.Engine.BE
 
             if ((object)retrieveDataObject != null)
             {
-                DataProviderActions action = DataProviderActions.LastRecord;
-                if (retrieveDataObject.RequeryRecords == RequeryMode.Default)
+                DataProviderActions action = DataProviderActions.GoLast;
+                if (retrieveDataObject.RequeryRecords == RequeryMode.ActiveRecord)
                 {
                     if (dtUpdate != null)
                     {
                         if (rowState == DataRowState.Deleted)
                         {
-                            action = DataProviderActions.NextRecord;
+                            action = DataProviderActions.GoNext;
                         }
                         else
                         {
-                            action = DataProviderActions.GoTo;
+                            action = DataProviderActions.GoRecord;
                         }
                     }
                     else
                     {
-                        action = DataProviderActions.Requery;
+                        action = DataProviderActions.Refresh;
                     }
                 }
 
@@ -481,7 +481,7 @@ namespace Cyrinex.Expertis.Engine.BE
                     dtLogData = updateDataObject.Data;
                 }
 
-                EntityAccessMode accessMode = EntityAccessMode.Select;
+                EntityAccessMode accessMode = EntityAccessMode.Read;
                 switch (rowState)
                 {
                     case DataRowState.Added:
@@ -495,7 +495,7 @@ namespace Cyrinex.Expertis.Engine.BE
                         break;
                 }
 
-                this.LogEntityAccess(DataProviderActions.UpdateRecords, updateDataObject.EntityName, updateDataObject.Name, dtLogData, null, accessMode);
+                this.LogEntityAccess(DataProviderActions.Update, updateDataObject.EntityName, updateDataObject.Name, dtLogData, null, accessMode);
             }
         }
 
@@ -544,7 +544,7 @@ namespace Cyrinex.Expertis.Engine.BE
                     // Only relations in GenerateXmlOnFhChanged mode are tracked. Their key values
                     // are captured before the business rules run, so that changes can be detected
                     // afterwards.
-                    if ((rd.RelationMode == RelationMode.GenerateXmlOnFhChanged) && (rd.PrimaryDataFields != null))
+                    if ((rd.RelationMode == RelationMode.ComplementaryMode) && (rd.PrimaryDataFields != null))
                     {
                         foreach (string field in rd.PrimaryDataFields)
                         {
@@ -565,7 +565,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 DataSet dsRequery = null;
                 foreach (RelatedData rd in retrieveDataObject.RetrieveRelatedInfo)
                 {
-                    if ((rd.RelationMode == RelationMode.GenerateXmlOnFhChanged) && (rd.PrimaryDataFields != null))
+                    if ((rd.RelationMode == RelationMode.ComplementaryMode) && (rd.PrimaryDataFields != null))
                     {
                         bool noEquals = false;
                         foreach (string field in rd.PrimaryDataFields)
@@ -666,7 +666,7 @@ namespace Cyrinex.Expertis.Engine.BE
             }
             else
             {
-                if (action == DataProviderActions.GoTo)
+                if (action == DataProviderActions.GoRecord)
                 {
                     numRegs = 0;
                     if (auxData != null)
@@ -771,9 +771,9 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 // Only Filter-mode relations are audited here, since linked relations follow a
                 // main record that is logged already.
-                if (logRequired && relatedDataItem.RelationMode == RelationMode.Filter)
+                if (logRequired && relatedDataItem.RelationMode == RelationMode.NoRelation)
                 {
-                    this.LogEntityAccess(relatedDataItem.EntityName, programName, filter, dt.Rows.Count, EntityAccessMode.Select);
+                    this.LogEntityAccess(relatedDataItem.EntityName, programName, filter, dt.Rows.Count, EntityAccessMode.Read);
                 }
 
                 dt.TableName = relatedDataItem.Name;
@@ -821,9 +821,9 @@ namespace Cyrinex.Expertis.Engine.BE
                     }
                 }
 
-                if (logRequired && relatedDataItem.RelationMode == RelationMode.Filter)
+                if (logRequired && relatedDataItem.RelationMode == RelationMode.NoRelation)
                 {
-                    this.LogEntityAccess(relatedDataItem.EntityName, programName, filter, numRegs, EntityAccessMode.Select);
+                    this.LogEntityAccess(relatedDataItem.EntityName, programName, filter, numRegs, EntityAccessMode.Read);
                 }
             }
         }
@@ -846,7 +846,7 @@ namespace Cyrinex.Expertis.Engine.BE
             // Each secondary field is matched to the primary field at the same index. If any
             // primary value is DBNull, an empty item is added and the loop stops. When Primary has
             // more fields than Secondary, no link condition is added at all.
-            if ((relatedDataItem.RelationMode == RelationMode.LinkByField) || (relatedDataItem.RelationMode == RelationMode.GenerateXmlOnFhChanged))
+            if ((relatedDataItem.RelationMode == RelationMode.ChildMode) || (relatedDataItem.RelationMode == RelationMode.ComplementaryMode))
             {
                 if ((relatedDataItem.PrimaryDataFields != null) && (relatedDataItem.SecondaryDataFields != null))
                 {
@@ -890,12 +890,12 @@ namespace Cyrinex.Expertis.Engine.BE
                 ProfileFilter profileFilter;
                 switch (action)
                 {
-                    case DataProviderActions.Requery:
+                    case DataProviderActions.Refresh:
                         profileFilter = GetProfileFilter(profile, retrieveDataObject.EntityName);
                         return AdminData.GetData(retrieveDataObject.ViewName, retrieveDataObject.FilterCriteria, null, null, false, false, profileFilter);
-                    case DataProviderActions.AddNew:
+                    case DataProviderActions.SchemaOnly:
                         return AdminData.GetData(retrieveDataObject.ViewName, FilterItem.Empty, null, null, true);
-                    case DataProviderActions.Complementary:
+                    case DataProviderActions.NewRecord:
                         return this.ConciliateNewRecord(retrieveDataObject);
                     default:
                         profileFilter = GetProfileFilter(profile, retrieveDataObject.EntityName);
@@ -997,10 +997,10 @@ namespace Cyrinex.Expertis.Engine.BE
 
             if (goToData == null)
             {
-                goToData = RetrievePrimaryTable(DataProviderActions.AddNew, retrieveDataObject, null, null);
+                goToData = RetrievePrimaryTable(DataProviderActions.SchemaOnly, retrieveDataObject, null, null);
             }
 
-            if (action == DataProviderActions.GoTo)
+            if (action == DataProviderActions.GoRecord)
             {
                 if (retrieveDataObject.NavigationFields != null)
                 {
@@ -1044,11 +1044,11 @@ namespace Cyrinex.Expertis.Engine.BE
                 // First and last record need no reference row, so the key table is returned empty.
                 // Previous, next and goto copy the current record's key values as the starting
                 // point.
-                if (action == DataProviderActions.FirstRecord | action == DataProviderActions.LastRecord)
+                if (action == DataProviderActions.GoFirst | action == DataProviderActions.GoLast)
                 {
                     addBlankRecord = false;
                 }
-                else if (action == DataProviderActions.PreviousRecord | action == DataProviderActions.NextRecord)
+                else if (action == DataProviderActions.GoPrevious | action == DataProviderActions.GoNext)
                 {
                     addBlankRecord = true;
                 }
@@ -1481,7 +1481,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 DataTable dt = AdminData.GetData(viewName, filterObject, fieldsStatement, null, false, false, GetProfileFilter(advInfo.EntityName));
                 if (entity.LogRequired)
                 {
-                    this.LogEntityAccess(advInfo.EntityName, null, filterObject, dt.Rows.Count, EntityAccessMode.Select);
+                    this.LogEntityAccess(advInfo.EntityName, null, filterObject, dt.Rows.Count, EntityAccessMode.Read);
                 }
 
                 return dt;
@@ -1536,7 +1536,7 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 if (entity.LogRequired)
                 {
-                    this.LogEntityAccess(advInfo.EntityName, null, filterObject, numRegs, EntityAccessMode.Select);
+                    this.LogEntityAccess(advInfo.EntityName, null, filterObject, numRegs, EntityAccessMode.Read);
                 }
             }
         }

@@ -89,8 +89,8 @@ namespace Cyrinex.Expertis.Engine.BE
                 
                 sa = new RijndaelManaged();
 
-                sa.Key = Cyrinex.Expertis.Engine.ApplicationService.CryptoService.Decrypt(Convert.FromBase64String(_key));
-                sa.IV = Cyrinex.Expertis.Engine.ApplicationService.CryptoService.Decrypt(Convert.FromBase64String(_IV));
+                sa.Key = Cyrinex.Expertis.Engine.BE.ApplicationService.CryptoService.Decrypt(Convert.FromBase64String(_key));
+                sa.IV = Cyrinex.Expertis.Engine.BE.ApplicationService.CryptoService.Decrypt(Convert.FromBase64String(_IV));
             }
 
             using (Cyrinex.Expertis.Engine.Remoting.StreamManger sm = new Cyrinex.Expertis.Engine.Remoting.StreamManger(doCompress, doEncrypt))

@@ -14,7 +14,6 @@ using Cyrinex.Expertis.Engine.BE.FastData;
 using System.IO;
 using System.Threading;
 using System.Security.Policy;
-using Cyrinex.Expertis.Engine.BE.Exceptions;
 
 namespace Cyrinex.Expertis.Engine.BE
 {
@@ -84,7 +83,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 
                 IChannel channel;
 
-                if (CHANNEL == HostChannel.Tcp)
+                if (CHANNEL == HostChannel.TcpIp)
                 {
                     channel = new TcpServerChannel(props, new GZipBinServerChannelSinkProvider());
                 }

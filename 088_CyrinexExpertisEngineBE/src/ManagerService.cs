@@ -5,7 +5,6 @@ using System.Reflection;
 using System.IO;
 using Cyrinex.Expertis.Engine.DAL;
 using Cyrinex.Expertis.Engine.DataObjects;
-using Cyrinex.Expertis.Engine.DataObjects.Filters;
 using Cyrinex.Expertis.Engine.BE;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
@@ -14,6 +13,9 @@ using System.Linq;
 
 namespace Cyrinex.Expertis.Engine.BE
 {
+    // The system table Program, not the client-side Engine.Program of the same name.
+    using Program = Cyrinex.Expertis.Engine.SystemDataObjects.Program;
+
     [Transactional(UpdateSessionLastUse = false)]
     public class ManagerService : ContextBoundObject
     {

@@ -1,8 +1,5 @@
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
-using Cyrinex.Expertis.Engine.SystemDataObjects.NameMappers;
-using Cyrinex.Expertis.Engine.Exceptions;
-using Cyrinex.Expertis.Engine.Services.Database;
 using Cyrinex.Expertis.Engine.DataObjects;
 using System.Runtime.CompilerServices;
 using Cyrinex.Expertis.Engine.BE.Alerts;

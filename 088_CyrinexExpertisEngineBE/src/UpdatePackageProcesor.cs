@@ -1,6 +1,5 @@
 using Cyrinex.Expertis.Engine.BE;
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
-using Cyrinex.Expertis.Engine.Exceptions;
 using Cyrinex.Expertis.Engine.DataObjects;
 
 namespace Cyrinex.Expertis.Engine.BE

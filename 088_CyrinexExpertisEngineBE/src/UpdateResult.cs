@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.Linq;
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
 using System.Data;
-using Cyrinex.Expertis.Engine.Exceptions;
 using Cyrinex.Expertis.Engine.DataObjects;
 using System.Runtime.CompilerServices;
 using System.Security.Cryptography;
@@ -288,7 +287,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// </summary>
         /// <param name="input">String del cual se quiere obtener el largo.</param>
         /// <returns> Retorna 0 si el valor es nulo, sino retorna el largo del string.</returns>
-        public static int Len(string input)
+        public static int Len(this string input)
         {
             // Null and empty both give 0.
             if (string.IsNullOrEmpty(input))

@@ -1500,7 +1500,7 @@ namespace Cyrinex.Expertis.Engine.DAL
 
         public static bool AddAsynchronousJob(JobRequest jobRequest)
         {
-            Job job = new Job();
+            SystemDataObjects.Job job = new SystemDataObjects.Job();
             job.IDJob = jobRequest.Job.IdJob;
             job.Method = jobRequest.Job.MethodName;
             job.JobDesc = jobRequest.Job.JobDesc;
@@ -1553,7 +1553,7 @@ namespace Cyrinex.Expertis.Engine.DAL
             }
             job.Parameter = (byte[])Global.SerializeParam(jobRequest.Job.Parameters);
 
-            JobSchedule schedule = new JobSchedule();
+            SystemDataObjects.JobSchedule schedule = new SystemDataObjects.JobSchedule();
             schedule.ID = Guid.NewGuid();
             schedule.IdJob = jobRequest.Job.IdJob;
             if (jobRequest.Schedule.Name == null)

@@ -12,7 +12,11 @@ namespace Cyrinex.Expertis.Engine.DAL
         ExecuteNonQuery,
         ExecuteReader,
         ExecuteScalar,
-        ExecuteXmlReader
+        ExecuteXmlReader,
+        // Other names the data providers use for the same modes (the reader mode gives a table).
+        NonQuery = ExecuteNonQuery,
+        DataTable = ExecuteReader,
+        XmlReader = ExecuteXmlReader
     }
     /// <summary>
     /// Database access contract. The Sys variants run against the system database; the others run

@@ -7,5 +7,9 @@ namespace Cyrinex.Expertis.Engine
 	{
 		WindowsAuthentication = 0,
 	    ExpertisAuthentication = 1,
+		// Other names the callers use: the Windows user of the machine, or the program's own user
+		// and password.
+		Windows = WindowsAuthentication, Integrated = WindowsAuthentication, PerMachine = WindowsAuthentication,
+		Expertis = ExpertisAuthentication, UserPassword = ExpertisAuthentication, SqlServer = ExpertisAuthentication, ByUser = ExpertisAuthentication,
 	}
 }

@@ -18,6 +18,17 @@ namespace Cyrinex.Expertis.Engine
 		Alerts = 16,
 		Processes = 32,
 		BusinessRules = 64,
-		All = 127
+		All = 127,
+		// Other names the callers give the same caches: the host's application service, the
+		// DAL's entity, database and table-structure caches (SystemInformation, AgentInformation
+		// and Users are the flags on which the host hands the reset to the DAL), the alerts, the
+		// processes and the business helpers.
+		Applications = Application, ApplicationService = Application,
+		ApplicationEntity = Entities, SystemInformation = Entities,
+		SystemDatabase = DataBases, AgentInformation = DataBases,
+		DBStructure = ApplicationTables, Users = ApplicationTables,
+		Alert = Alerts,
+		FlowControlTypes = Processes, Agents = Processes,
+		BusinessHelper = BusinessRules
 	}
 	}

@@ -16,7 +16,10 @@ namespace Cyrinex.Expertis.Engine
 		/// </summary>
 		GoFirst = 0, GoNext = 1, GoPrevious = 2, GoLast = 3, GoRecord = 4, SchemaOnly = 5,
         All = 6, Update = 7, NewRecord = 8,
-        Refresh = 9
+        Refresh = 9,
+        // Other names the data providers use for the same navigation: the first, last, next,
+        // previous or a given record, and the schema alone (no rows).
+        First = GoFirst, Last = GoLast, Next = GoNext, Previous = GoPrevious, Specific = GoRecord, NoRows = SchemaOnly
 			}
 			#endregion
 }

@@ -17,7 +17,10 @@ namespace Cyrinex.Expertis.Engine
         LessThanOrEqual = 2,
         GreaterThan = 3,
         GreaterThanOrEqual = 4,
-        NotEqual = 5
+        NotEqual = 5,
+        // Other names the data providers' composers use for the same operators.
+        Greater = GreaterThan, GreaterOrEqual = GreaterThanOrEqual, MajorEqualThan = GreaterThanOrEqual,
+        Less = LessThan, LessOrEqual = LessThanOrEqual, MinorEqualThan = LessThanOrEqual
     }
     #endregion
 }

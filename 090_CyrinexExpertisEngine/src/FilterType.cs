@@ -14,7 +14,11 @@ namespace Cyrinex.Expertis.Engine
         /// Explicit values 0 to 4.
         /// </summary>
         Numeric = 0, DateTime = 1, Boolean = 2, String = 3,
-        Guid = 4
+        Guid = 4,
+        // The callers also call text filters Text.
+        Text = String,
+        // ... and date filters Date.
+        Date = DateTime
     }
     #endregion
 }

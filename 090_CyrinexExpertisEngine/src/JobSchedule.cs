@@ -55,6 +55,9 @@ namespace Cyrinex.Expertis.Engine {
         public JobState State;
     }
 
+    // JobState and JobSchedule also stand in JobSchedule.2.cs; that copy builds (its JobSchedule
+    // carries the schedule AdminData stores, its JobState the values xJob.JobState holds: 1 running).
+#if JOBSCHEDULE_FIRST_COPY
     /// <summary>
     /// Representa un estado de un trabajo
     /// </summary>
@@ -108,6 +111,7 @@ namespace Cyrinex.Expertis.Engine {
     [Serializable()]
     public class JobSchedule {
     }
+#endif
 
     /// <summary>
     /// Información sobre un trabajo para ser ejecutado

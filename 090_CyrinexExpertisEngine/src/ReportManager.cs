@@ -238,7 +238,7 @@ namespace Cyrinex.Expertis.Engine {
                         // Range values need a range-capable parameter, otherwise the method
                         // throws. A single-value parameter keeps only the first value and ignores
                         // the rest.
-                        if (crParam.DiscreteOrRangeKind == DiscreteOrRangeKind.RangeValue || crParam.DiscreteOrRangeKind == DiscreteOrRangeKind.DiscreteAndRangeValue) {
+                        if (crParam.DiscreteOrRangeKind == CrystalDecisions.Shared.DiscreteOrRangeKind.RangeValue || crParam.DiscreteOrRangeKind == CrystalDecisions.Shared.DiscreteOrRangeKind.DiscreteAndRangeValue) {
                             crParamRangeValue = new ParameterRangeValue();
                             crParamRangeValue.StartValue = ((Range)value).mStartValue;
                             crParamRangeValue.EndValue = ((Range)value).mEndValue;
@@ -250,7 +250,7 @@ namespace Cyrinex.Expertis.Engine {
                         } else {
                             throw new Exception("El parámetro '" + crParam.Name + "' no admite valores de tipo rango.");
                         }
-                    } else if (crParam.DiscreteOrRangeKind == DiscreteOrRangeKind.DiscreteValue || crParam.DiscreteOrRangeKind == DiscreteOrRangeKind.DiscreteAndRangeValue) {
+                    } else if (crParam.DiscreteOrRangeKind == CrystalDecisions.Shared.DiscreteOrRangeKind.DiscreteValue || crParam.DiscreteOrRangeKind == CrystalDecisions.Shared.DiscreteOrRangeKind.DiscreteAndRangeValue) {
                         crParamDiscreteValue = new ParameterDiscreteValue();
                         crParamDiscreteValue.Value = value;
                         crParamValues.Add(crParamDiscreteValue);

@@ -1,7 +1,6 @@
 using System;
 using System.Collections.Generic;
 using System.Reflection;
-using Cyrinex.Expertis.Engine.Exceptions;
 using Cyrinex.Expertis.Engine.DataObjects;
 using System.Security.Principal;
 

@@ -38,7 +38,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
             var minuteOfDay = (t.Hour * 60) + DateTime.Now.Minute;
 
             var filter =
-                new NumberFilterItem("ActionTrigger", (int)AlertTrigger.Timed) &
+                new NumberFilterItem("ActionTrigger", (int)AlertTrigger.Time) &
                 new NumberFilterItem("ExecuteAtMinuteOfDay", minuteOfDay);
 
             return AdminData.GetListOf<Alert>(filter, null);
@@ -83,7 +83,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 var alertExtensionArgs = new AlertExtensionArgs
                 {
                     Alert = alert,
-                    Trigger = AlertTrigger.Timed,
+                    Trigger = AlertTrigger.Time,
                     DatabaseID = alert.Database.Value
                 };
 
@@ -213,13 +213,13 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
             // leaves the default view, with all non-deleted rows.
             switch (alertTaskData.Trigger)
             {
-                case AlertTrigger.OnInsert:
+                case AlertTrigger.Insert:
                     matched.RowStateFilter = DataViewRowState.Added;
                     break;
-                case AlertTrigger.OnUpdate:
+                case AlertTrigger.Update:
                     matched.RowStateFilter = DataViewRowState.ModifiedCurrent;
                     break;
-                case AlertTrigger.OnDelete:
+                case AlertTrigger.Delete:
                     matched.RowStateFilter = DataViewRowState.Deleted;
                     break;
             }
@@ -538,7 +538,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 // Despues de
                 DataRow afterRowValues = null;
                 // On delete the record no longer exists, so no current values are queried.
-                if (trigger != AlertTrigger.OnDelete)
+                if (trigger != AlertTrigger.Delete)
                 {
                     var recipientsAfter = PreprocessQueryAfter(alertMsg.Tables, null);
                     if (recipientsAfter != null)
@@ -554,9 +554,9 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 // Antes de
                 QueryParts? recipientsBefore = null;
                 // On insert there is no previous version, so no before values are queried.
-                if (trigger != AlertTrigger.OnInsert)
+                if (trigger != AlertTrigger.Insert)
                 {
-                    recipientsBefore = PreprocessQueryBefore(alertMsg.Tables, matchedRow);
+                    recipientsBefore = PreprocessQueryBefore(alertMsg.Tables, matchedRow, null);
                 }
 
                 DataRow beforeRowValues = null;
@@ -578,7 +578,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
 
                     foreach (var afterField in afterFields)
                     {
-                        if (trigger == AlertTrigger.OnDelete)
+                        if (trigger == AlertTrigger.Delete)
                         {
                             message = message.Replace($"<%=AFTER.{afterField.Alias}.{afterField.Name}%>", null);
                         }
@@ -598,7 +598,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
 
                     foreach (var beforeField in beforeFields)
                     {
-                        if (trigger == AlertTrigger.OnInsert)
+                        if (trigger == AlertTrigger.Insert)
                         {
                             message = message.Replace($"<%=BEFORE.{beforeField.Alias}.{beforeField.Name}%>", null);
                         }
@@ -866,7 +866,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
             // operator other than equality turns into IS NOT NULL.
             if (valueForFilter is DBNull)
             {
-                return new IsNullFilterItem(ComposeField(cond), realCondition == FilterOperator.Equality);
+                return new IsNullFilterItem(ComposeField(cond), realCondition == FilterOperator.Equal);
             }
 
             return new FilterItem(ComposeField(cond), realCondition, valueForFilter);
@@ -990,34 +990,34 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
             switch (cond.TemporalModifier)
             {
                 case "<%CHANGED%>":
-                    return FilterOperator.Distinct;
+                    return FilterOperator.NotEqual;
 
                 case "<%NOTCHANGED%>":
-                    return FilterOperator.Equality;
+                    return FilterOperator.Equal;
             }
 
             switch (cond.Operator)
             {
                 case ">":
-                    return FilterOperator.Greater;
+                    return FilterOperator.GreaterThan;
 
                 case "<":
-                    return FilterOperator.Less;
+                    return FilterOperator.LessThan;
 
                 case ">=":
-                    return FilterOperator.GreaterOrEqual;
+                    return FilterOperator.GreaterThanOrEqual;
 
                 case "<=":
-                    return FilterOperator.LessOrEqual;
+                    return FilterOperator.LessThanOrEqual;
 
                 case "=":
-                    return FilterOperator.Equality;
+                    return FilterOperator.Equal;
 
                 case "<>":
-                    return FilterOperator.Distinct;
+                    return FilterOperator.NotEqual;
 
                 default:
-                    return FilterOperator.Equality;
+                    return FilterOperator.Equal;
             }
         }
 
@@ -1070,7 +1070,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 // The accumulator starts at the identity of the operator: true for AND, false for
                 // OR. Conditions that yield a filter leave it untouched, so a rule made only of
                 // filter conditions keeps this start value.
-                var result = cond.UnionOperator == ConditionUnionOperator.AndOperator;
+                var result = cond.UnionOperator == ConditionUnionOperator.And;
 
                 foreach (var alertCond in cond.Conditions)
                 {
@@ -1078,7 +1078,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                     var conditionResult = ComposeAlertCondition(alertCond, tablaEntidad, matchedRow, resultBefore);
                     if (conditionResult.Result.HasValue)
                     {
-                        if (cond.UnionOperator == ConditionUnionOperator.AndOperator)
+                        if (cond.UnionOperator == ConditionUnionOperator.And)
                         {
                             result &= conditionResult.Result.Value;
                         }
@@ -1089,7 +1089,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                     }
                     else if (conditionResult.Filter != null)
                     {
-                        if (cond.UnionOperator == ConditionUnionOperator.AndOperator)
+                        if (cond.UnionOperator == ConditionUnionOperator.And)
                         {
                             filters &= conditionResult.Filter;
                         }
@@ -1105,7 +1105,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 // With OR, a true boolean part settles it; only when all are false do the filters
                 // decide. A result that is neither true nor false means "run the filter against
                 // the database".
-                if (cond.UnionOperator == ConditionUnionOperator.AndOperator)
+                if (cond.UnionOperator == ConditionUnionOperator.And)
                 {
                     if (result && filters != null)
                     {

@@ -33,7 +33,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
     }
 
     /// <summary>
-    /// Clearing forces the next AlertCache read to reload timed alerts from storage.
+    /// Clearing forces the next AlertCache read to reload entity alerts from storage.
     /// </summary>
     public static void ResetAlertCache()
     {
@@ -41,11 +41,12 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
     }
 
     /// <summary>
-    /// Only Timed alerts are cached; PreTestAlert checks entities against this list alone.
+    /// Only entity alerts (insert, update, delete) are cached; PreTestAlert and TestEntityAlerts
+    /// check entities against this list alone. Timed alerts are read when their minute comes.
     /// </summary>
     static void SetAlertCache()
     {
-      IFilter filter = new FilterItem("ActionTrigger", FilterOperator.Equal, AlertTrigger.Timed);
+      IFilter filter = new FilterItem("ActionTrigger", FilterOperator.NotEqual, AlertTrigger.Time);
 
       lock (s_AlertCacheLock)
         s_AlertCache = AdminData.GetListOf<Cyrinex.Expertis.Engine.SystemDataObjects.Alert>(filter, null, true);
@@ -149,11 +150,11 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
       // method returns.
       data.DefaultView.RowStateFilter = DataViewRowState.Added;
       if (data.DefaultView.Count != 0)
-        alertList.Add(new AlertTaskData(entity, data, databaseId, AlertTrigger.New, tokenInfo));
+        alertList.Add(new AlertTaskData(entity, data, databaseId, AlertTrigger.Insert, tokenInfo));
 
       data.DefaultView.RowStateFilter = DataViewRowState.ModifiedCurrent;
       if (data.DefaultView.Count != 0)
-        alertList.Add(new AlertTaskData(entity, data, databaseId, AlertTrigger.Modify, tokenInfo));
+        alertList.Add(new AlertTaskData(entity, data, databaseId, AlertTrigger.Update, tokenInfo));
 
       data.DefaultView.RowStateFilter = DataViewRowState.Deleted;
       if (data.DefaultView.Count != 0)

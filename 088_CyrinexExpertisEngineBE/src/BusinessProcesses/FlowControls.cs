@@ -81,7 +81,7 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
         {
             ArrayList currentData = new ArrayList();         
             // One process instance is fetched before the loop and reused for every item.
-            TProcess process = ProcessServer.GetProcess<TProcess>();
+            TProcess process = (TProcess)ProcessServer.GetProcess<TProcess>();
             foreach (object childData in this.Enumerate(data, services))
             {
                 try
@@ -305,7 +305,7 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
             if (m_booleanTask((TIn)data, services))
             {
                 // A process instance is fetched only when the condition holds.
-                TProcess process = ProcessServer.GetProcess<TProcess>();
+                TProcess process = (TProcess)ProcessServer.GetProcess<TProcess>();
                 return process.Run(data, services);
             }
             return data;

@@ -2,14 +2,11 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.Reflection;
-using Cyrinex.Expertis.Engine.Interfaces;
 
 using Cyrinex.Expertis.Engine.DAL;
 
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Cyrinex.Expertis;
-using Cyrinex.Expertis.Engine.IO;
-using Cyrinex.Expertis.ExpertisApp;
 
 namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses {
     /// <summary>
@@ -114,9 +111,9 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses {
             // Aplicar los cambios que tengan como tarea relativa la propia definición del proceso.
             foreach (ProcessTaskChange change in taskChanges.ToArray()) {
                 if (change.RelativeTaskID == processId) {
-                    if (change.ChangeType == TaskChangeType.AddAtBegin)
+                    if ((TaskChangeType)change.ChangeType == TaskChangeType.InsertFirst)
                         processTasks.Insert(0, CreateTask(change));
-                    else if (change.ChangeType == TaskChangeType.AddAtEnd)
+                    else if ((TaskChangeType)change.ChangeType == TaskChangeType.InsertLast)
                         processTasks.Add(CreateTask(change));
                     // Quitar el procesado para evitar problemas de reevaluación después.
                     taskChanges.Remove(change);
@@ -138,11 +135,11 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses {
                     if (task != null) {
                         // Disabled tasks are only collected here and removed after the loop, so
                         // later changes can still be placed relative to them.
-                        if (change.ChangeType == TaskChangeType.Disable)
+                        if ((TaskChangeType)change.ChangeType == TaskChangeType.Disable)
                             tasksToRemove.Add(task);
-                        else if (change.ChangeType == TaskChangeType.AddBefore)
+                        else if ((TaskChangeType)change.ChangeType == TaskChangeType.InsertBefore)
                             processTasks.Insert(processTasks.IndexOf(task), CreateTask(change));
-                        else if (change.ChangeType == TaskChangeType.AddAfter)
+                        else if ((TaskChangeType)change.ChangeType == TaskChangeType.InsertAfter)
                             processTasks.Insert(processTasks.IndexOf(task) + 1, CreateTask(change));
 
                         taskChanges.Remove(change);

@@ -35,6 +35,11 @@ namespace Cyrinex.Expertis.Engine.DataObjects
 		/// <summary>
 		/// Object with its modifications
 		/// </summary>
-		Current				= DataObjectState.Unchanged | DataObjectState.New | DataObjectState.Modified
+		Current				= DataObjectState.Unchanged | DataObjectState.New | DataObjectState.Modified,
+
+		// Other names the callers use for the same states.
+		Unmodified			= Unchanged,
+		Added				= New,
+		Created				= New
 	}
 }
