@@ -6,7 +6,7 @@ namespace Cyrinex.Expertis.Business.General
     /// <summary>
     /// Clase MonedaEntityInfo
     /// </summary>
-    public class MonedaEntityInfo : Cyrinex.Expertis.Engine.BE.ClassEntityInfo
+    public class MonedaEntityInfo : ClassEntityInfo
     {
         
         public MonedaEntityInfo()

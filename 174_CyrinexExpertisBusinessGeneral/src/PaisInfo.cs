@@ -6,7 +6,7 @@ namespace Cyrinex.Expertis.Business.General
     /// <summary>
     /// Clase PaisInfo
     /// </summary>
-    public class PaisInfo : Cyrinex.Expertis.Engine.BE.ClassEntityInfo
+    public class PaisInfo : ClassEntityInfo
     {
         
         public PaisInfo()
