@@ -88,9 +88,10 @@ public class ExpertisHost : ServiceBase
         var args2 = new string[1];
         args2[0] = ServiceName;
         System.AppDomain newDomain;
-        // The fifth argument is shadowCopyFiles, so this turns on shadow copying in the worker
-        // domain.
-        newDomain = System.AppDomain.CreateDomain(domainName, null, null, null, clickOnceSupport, adInitializer, args2);
+        // Shadow copying is on in the worker domain. Its folder and config are this exe's, also where
+        // the service runs in another tool's domain (mono-service).
+        var setup = new System.AppDomainSetup { ApplicationBase = System.IO.Path.GetDirectoryName(typeof(ExpertisHost).Assembly.Location), ConfigurationFile = typeof(ExpertisHost).Assembly.Location + ".config", ShadowCopyFiles = clickOnceSupport ? "true" : "false", AppDomainInitializer = adInitializer, AppDomainInitializerArguments = args2 };
+        newDomain = System.AppDomain.CreateDomain(domainName, null, setup);
         
     }
 

@@ -37,7 +37,7 @@ public class ProjectInstaller : System.Configuration.Install.Installer
 
                 // This must match the name the service reads from the same setting at run time. A
                 // missing or empty value keeps the designer name.
-                var xmlNode = xmlDoc.SelectSingleNode("//applicationSettings/Expertis.Host.Properties.Settings/setting[@name=\"ServiceName\"]/value");
+                var xmlNode = xmlDoc.SelectSingleNode("//applicationSettings/Lornezo.Host.Properties.Settings/setting[@name=\"ServiceName\"]/value");
                 if(xmlNode != null)
                 {
                     if(!string.IsNullOrEmpty(xmlNode.InnerText))
@@ -46,7 +46,7 @@ public class ProjectInstaller : System.Configuration.Install.Installer
                     }
                 }
 
-                xmlNode = xmlDoc.SelectSingleNode("//applicationSettings/Expertis.Host.Properties.Settings/setting[@name=\"DisplayName\"]/value");
+                xmlNode = xmlDoc.SelectSingleNode("//applicationSettings/Lornezo.Host.Properties.Settings/setting[@name=\"DisplayName\"]/value");
                 if (xmlNode != null)
                 {
                     if (!string.IsNullOrEmpty(xmlNode.InnerText))

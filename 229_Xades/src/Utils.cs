@@ -549,7 +549,7 @@ namespace Xades
 
             switch (ocspResp.Status)
             {
-                case OcspRespGenerator.Successful: // ok, we're good to go            
+                case OCSPRespGenerator.Successful: // ok, we're good to go            
                     var basicResp = (BasicOcspResp) ocspResp.GetResponseObject();
 
                     if (!VerificarFirmaOCSP(basicResp, issuerCert))
@@ -579,15 +579,15 @@ namespace Xades
                         throw new Exception(Consts.ErrorUnknownCertificate);
                     }
                     break;
-                case OcspRespGenerator.MalformedRequest:
+                case OCSPRespGenerator.MalformedRequest:
                     throw new Exception(Consts.ErrorCheckOnLineOCSP);
-                case OcspRespGenerator.InternalError:
+                case OCSPRespGenerator.InternalError:
                     throw new Exception(Consts.ErrorCheckOnLineOCSP);
-                case OcspRespGenerator.TryLater:
+                case OCSPRespGenerator.TryLater:
                     throw new Exception(Consts.ErrorCheckOnLineOCSP);
-                case OcspRespGenerator.SigRequired:
+                case OCSPRespGenerator.SigRequired:
                     throw new Exception(Consts.ErrorCheckOnLineOCSP);
-                case OcspRespGenerator.Unauthorized:
+                case OCSPRespGenerator.Unauthorized:
                     throw new Exception(Consts.ErrorCheckOnLineOCSP);
                 default:
                     throw new Exception(Consts.ErrorCheckOnLineOCSP);

@@ -208,7 +208,7 @@ namespace Xades
 		    BcOcsp.OcspResp ocspResponse = new BcOcsp.OcspResp(memStream.ToArray());
 			switch(ocspResponse.Status)
 			{
-				case BcOcsp.OcspRespGenerator.Successful:
+				case BcOcsp.OCSPRespGenerator.Successful:
 					//Good, analyze the response
 			   		BcOcsp.BasicOcspResp r = (BcOcsp.BasicOcspResp)ocspResponse.GetResponseObject();
 					if (!VerificarRespuestaOCSP(r, certEndEntity))
@@ -243,15 +243,15 @@ namespace Xades
 							return "Resp:OK - Certificate: Different CertificateID !!!";
 						}
 					}
-				case BcOcsp.OcspRespGenerator.MalformedRequest:
+				case BcOcsp.OCSPRespGenerator.MalformedRequest:
 					return "Your request did not fit the RFC 2560 syntax!";
-				case BcOcsp.OcspRespGenerator.InternalError:
+				case BcOcsp.OCSPRespGenerator.InternalError:
 					return "An internal error occured in the OCSP Server!";
-				case BcOcsp.OcspRespGenerator.TryLater:
+				case BcOcsp.OCSPRespGenerator.TryLater:
 					return "The server was too busy to answer you!";
-				case BcOcsp.OcspRespGenerator.SigRequired:
+				case BcOcsp.OCSPRespGenerator.SigRequired:
 					return "Your request was not signed!";
-				case BcOcsp.OcspRespGenerator.Unauthorized:
+				case BcOcsp.OCSPRespGenerator.Unauthorized:
 					return "The server could not authenticate you!";
 				default:
 					return "Unknown OCSPResponse status code!";

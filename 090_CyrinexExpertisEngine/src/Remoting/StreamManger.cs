@@ -73,7 +73,8 @@ namespace Cyrinex.Expertis.Engine.Remoting {
                     CopyStream(responseStream, msTmp);
                 }
 
-                resultStream = new MemoryStream(ms.ToArray());
+                byte[] bytes = ms.ToArray();
+                resultStream = new MemoryStream(bytes, 0, bytes.Length, false, true);
             }
 
             return resultStream;

@@ -7,6 +7,8 @@ namespace Lornezo.Host
     {
         static void Main()
         {
+            // A service started by mono-service runs in that tool's domain, whose config is not this exe's.
+            System.AppDomain.CurrentDomain.SetData("APP_CONFIG_FILE", System.Reflection.Assembly.GetExecutingAssembly().Location + ".config");
             // Every WriteEntry uses the service name as its source, so the source must exist
             // before the service runs.
             if (!EventLog.SourceExists(Properties.Settings.Default.ServiceName))

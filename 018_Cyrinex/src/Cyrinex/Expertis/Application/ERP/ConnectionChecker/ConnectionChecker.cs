@@ -2,6 +2,7 @@ using System;
 using System.Timers;
 using System.Diagnostics;
 using Cyrinex.Expertis.Engine.UI;
+using Lornezo.Application.ERP.ConnectionChecker;
 
 namespace Cyrinex.Expertis.Application.ERP.ConnectionChecker
 {

@@ -1,0 +1,10 @@
+// Stands in for the enumerations of the Janus WinForms controls in Janus.Windows.ButtonBar: the names and values
+// that this program's designers and code use, collected from those files. Values are only kept and compared.
+namespace Janus.Windows.ButtonBar
+{
+    public enum Alignment { Near }
+    public enum VisualStyle { Standard, Office2003, Office2007, VS2005, London2003 }
+    public enum TriState { Default = 1, True = -1, False = 0 }
+    public enum ButtonBarView { Default, ExplorerBarLargeIcons }
+    public enum ButtonBarStyle { ToolbarS3Label }
+}
