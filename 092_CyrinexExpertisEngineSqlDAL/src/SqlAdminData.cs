@@ -792,7 +792,7 @@ namespace Cyrinex.Expertis.Engine.SqlDAL
         /// </summary>
         public string SetProfileCriteria(string sentence, ProfileFilter profileFilter)
         {
-            if (profileFilter == null)
+            if (profileFilter == null || profileFilter.FilterType == ProfileType.NoProfile)
             {
                 return sentence;
             }

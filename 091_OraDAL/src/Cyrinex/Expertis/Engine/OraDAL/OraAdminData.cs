@@ -19,7 +19,7 @@ namespace Cyrinex.Expertis.Engine.OraDAL
         public bool AlertFilterExecute(IFilter where, string from)
         {
             string query = OraAlerts.TranslateAlertFilterToQuery(where, from);
-            int foundElements = (int)this.Execute(new OracleCommand(query), ExecuteCommand.ExecuteScalar);
+            int foundElements = Convert.ToInt32(this.Execute(new OracleCommand(query), ExecuteCommand.ExecuteScalar));
 
             return (foundElements != 0);
         }
@@ -419,10 +419,10 @@ namespace Cyrinex.Expertis.Engine.OraDAL
 
                         FilterOperator filterOperator = FilterOperator.Equal;
                         if (recordNavigate == DataProviderActions.Next)
-                            filterOperator = FilterOperator.MajorEqualThan;
+                            filterOperator = FilterOperator.GreaterThan;
                         else
                         {
-                            filterOperator = FilterOperator.MinorEqualThan;
+                            filterOperator = FilterOperator.LessThan;
                             orden = " Desc";
                         }
                         dr = currentPosition.Rows[0];
