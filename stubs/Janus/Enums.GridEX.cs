@@ -1,5 +1,7 @@
 // Stands in for the enumerations of the Janus WinForms controls in Janus.Windows.GridEX: the names and values
 // that this program's designers and code use, collected from those files. Values are only kept and compared.
+// InheritableBoolean and TriState hold False = 0 and True = -1, so the code's Boolean assignments (.Enabled = False,
+// .Visible = True) and Boolean tests keep their meaning under VB's conversions.
 namespace Janus.Windows.GridEX
 {
     public enum InheritableBoolean { Default = 1, True = -1, False = 0 }
@@ -24,7 +26,7 @@ namespace Janus.Windows.GridEX
     public enum TriState { Default = 1, True = -1, False = 0 }
     public enum CellSelectionMode { EntireRow, SingleCell }
     public enum NumericEditValueType { CurrencyTextBox, Double, GeneralNumericTextBox, Int32, Int64, Integer, NullableDecimal, SByte, UByte, Currency }
-    public enum GroupTotals { Default, Never, Always, ExpandedGroup }
+    public enum GroupTotals { Default, Never, Always, ExpandedGroup, False }
     public enum GroupMode { Default, Collapsed, Expanded }
     public enum ColumnBoundMode { Bound, Unbound, UnboundFetch }
     public enum SelectionMode { SingleSelection, MultipleSelection, MultipleSelectionSameTable }
@@ -45,7 +47,7 @@ namespace Janus.Windows.GridEX
     public enum FormatMode { UseIFormattable }
     public enum FocusStyle { None }
     public enum EditTarget { Cell, EditText, Value }
-    public enum EditMode { EditOff }
+    public enum EditMode { EditOff, EditOn }
     public enum ColumnAutoSizeMode { DisplayedCellsAndHeader }
     public enum BackgroundGradientMode { WindowsXP }
     public enum AlphaMode { UseAlpha }

@@ -1,5 +1,7 @@
 // Stands in for the enumerations of the Janus WinForms controls in Janus.Windows.Schedule: the names and values
 // that this program's designers and code use, collected from those files. Values are only kept and compared.
+// InheritableBoolean and TriState hold False = 0 and True = -1, so the code's Boolean assignments (.Enabled = False,
+// .Visible = True) and Boolean tests keep their meaning under VB's conversions.
 namespace Janus.Windows.Schedule
 {
     public enum ScheduleDayOfWeek { Monday }

@@ -67,6 +67,8 @@ namespace Janus.Windows.EditControls
     public class UIRadioButton : RadioButton
     {
         public UIRadioButton() { }
+        /// <summary>The checked state as a bindable object.</summary>
+        public object BindableValue { get { return Checked; } set { Checked = value != null && !(value is DBNull) && Convert.ToBoolean(value); } }
         public VisualStyle VisualStyle { get; set; }
         public bool UseThemes { get; set; }
     }
@@ -93,7 +95,6 @@ namespace Janus.Windows.EditControls
         public UIComboBoxItem Add(UIComboBoxItem item) { items.Add(item); return item; }
         public UIComboBoxItem Add(string text) { return Add(new UIComboBoxItem(text)); }
         public UIComboBoxItem Add(string text, object value) { return Add(new UIComboBoxItem(text, value)); }
-        public UIComboBoxItem Add(object value, string text) { return Add(new UIComboBoxItem(text, value)); }
         public void AddRange(UIComboBoxItem[] its) { foreach (var i in its) items.Add(i); }
         public void Clear() { items.Clear(); }
         public void Remove(UIComboBoxItem item) { items.Remove(item); }
@@ -134,6 +135,8 @@ namespace Janus.Windows.EditControls
             }
         }
         public object Value { get { return SelectedValue; } set { SelectedValue = value; } }
+        /// <summary>True when the text typed matches no item.</summary>
+        public bool NotInList { get { if (SelectedIndex >= 0) return false; foreach (object o in base.Items) if (string.Equals(Convert.ToString(o), Text, StringComparison.CurrentCultureIgnoreCase)) return false; return Text.Length > 0; } }
         public event EventHandler SelectedItemChanged;
         protected override void OnSelectedIndexChanged(EventArgs e) { base.OnSelectedIndexChanged(e); SelectedItemChanged?.Invoke(this, e); }
         public void BeginInit() { }

@@ -29,6 +29,8 @@ namespace Janus.Windows.GridEX
         public int Width { get; set; }
         public object Tag { get; set; }
         public VisualStyle VisualStyle { get; set; }
+        public BorderStyle BorderStyle { get; set; }
+        public System.Drawing.Color FlatBorderColor { get; set; }
         public bool ColumnAutoResize { get; set; }
         public InheritableBoolean ColumnHeaders { get; set; }
         public GridEXFormatStyleCollection FormatStyles { get; } = new GridEXFormatStyleCollection();

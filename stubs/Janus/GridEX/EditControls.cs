@@ -326,6 +326,7 @@ namespace Janus.Windows.GridEX.EditControls
         public int DropDownWidth { get { return cb.DropDownWidth; } set { if (value > 0) cb.DropDownWidth = value; } }
         public int Count { get { return cb.Items.Count; } }
         public void SelectAll() { cb.SelectAll(); }
+        public string SelectedText { get { return cb.SelectedText; } set { cb.SelectedText = value; } }
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); cb.BackColor = Enabled ? backColor : disabledBackColor; }
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); if (!cb.Focused) cb.Focus(); }
 

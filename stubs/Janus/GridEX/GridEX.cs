@@ -200,9 +200,10 @@ namespace Janus.Windows.GridEX
 
         // ================= data binding =================
 
+        object realSource;
         public object DataSource
         {
-            get { return dataSource; }
+            get { return dataSource ?? realSource; }
             set { SetDataBinding(value, dataMember); }
         }
         public string DataMember
@@ -216,6 +217,7 @@ namespace Janus.Windows.GridEX
         {
             EndPendingEdit(false);
             this.dataSource = dataSource;
+            realSource = null;
             this.dataMember = dataMember ?? "";
             unbound.Clear();
             checkedItems.Clear();
@@ -224,7 +226,8 @@ namespace Janus.Windows.GridEX
             {
                 bs.RaiseListChangedEvents = true;
                 dgv.DataSource = null;
-                if (dataSource == null) { bs.DataSource = null; }
+                // only lists are bound; any other object (a designer may set the form itself) shows no rows
+                if (dataSource == null || !(dataSource is IList || dataSource is IListSource)) { bs.DataSource = null; this.dataSource = null; realSource = dataSource; }
                 else
                 {
                     bs.DataMember = "";
@@ -974,7 +977,15 @@ namespace Janus.Windows.GridEX
         public void EnsureVisible() { if (dgv.CurrentCell != null) { try { dgv.FirstDisplayedScrollingRowIndex = dgv.CurrentCell.RowIndex; } catch (InvalidOperationException) { } } }
         public void EnsureVisible(int position) { if (position >= 0 && position < dgv.Rows.Count) { try { dgv.FirstDisplayedScrollingRowIndex = position; } catch (InvalidOperationException) { } } }
         internal void InvalidateGrid() { dgv.Invalidate(); totals.Invalidate(); }
-        public bool EditMode { get { return dgv.IsCurrentCellInEditMode; } }
+        /// <summary>Whether the current cell is being edited; EditOff ends the edit, EditOn starts one.</summary>
+        public EditMode EditMode
+        {
+            get { return dgv.IsCurrentCellInEditMode ? EditMode.EditOn : EditMode.EditOff; }
+            set { if (value == EditMode.EditOff) { if (dgv.IsCurrentCellInEditMode) dgv.EndEdit(); } else if (dgv.CurrentCell != null) dgv.BeginEdit(true); }
+        }
+        /// <summary>The text box of the cell being edited, or null.</summary>
+        public TextBox EditTextBox { get { return dgv.EditingControl as TextBox; } }
+        public NewRowEnterKeyBehavior NewRowEnterKeyBehavior { get; set; }
 
         /// <summary>Searches a column for a value from the current row on and moves to the row found.</summary>
         public bool Find(GridEXColumn column, ConditionOperator conditionOperator, object value1, int startRow, int direction)
@@ -1232,6 +1243,14 @@ namespace Janus.Windows.GridEX
                 hasPendingValue = false;
                 if (changed)
                 {
+                    // the value a handler set in UpdatingCell is the one stored
+                    if (e.RowIndex < bs.Count)
+                    {
+                        object stored = GetItemValue(bs[e.RowIndex], c);
+                        object wanted = pendingValue ?? DBNull.Value;
+                        if (!DataHelper.ValuesEqual(stored, wanted) || (stored is DBNull) != (wanted is DBNull))
+                        { updating++; try { SetItemValue(GetRow(e.RowIndex), c, wanted); } finally { updating--; } }
+                    }
                     MarkRowDirty(e.RowIndex);
                     OnCellUpdated(new ColumnActionEventArgs(c));
                     if (UpdateMode == UpdateMode.CellUpdate && !addingRow) FinishRow(e.RowIndex);
@@ -1299,6 +1318,8 @@ namespace Janus.Windows.GridEX
         {
             if (binding) return;
             int r = dgv.CurrentCell == null ? -1 : dgv.CurrentCell.RowIndex;
+            // leaving a changed row ends its edit (when the row-validating step hasn't done it already)
+            if (r != lastRowIndex && (rowDirty || addingRow) && editedRowIndex >= 0 && r != editedRowIndex) FinishRow(editedRowIndex);
             OnCurrentCellChanged(EventArgs.Empty);
             if (r != lastRowIndex) { lastRowIndex = r; }
         }

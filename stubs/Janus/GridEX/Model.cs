@@ -376,6 +376,8 @@ namespace Janus.Windows.GridEX
             order.Insert(pos, c);
             if (table != null) table.OnColumnChanged(c, false);
         }
+        /// <summary>The column shown at a display position, or null.</summary>
+        public GridEXColumn GetColumnInPosition(int position) { return position >= 0 && position < order.Count ? order[position] : null; }
         /// <summary>Columns in display order.</summary>
         public GridEXColumn[] GetColumnsInPositionOrder() { return order.ToArray(); }
         internal List<GridEXColumn> Ordered { get { return order; } }
@@ -439,6 +441,8 @@ namespace Janus.Windows.GridEX
     {
         internal GridEXTable table;
         public GridEXGroup this[int index] { get { return (GridEXGroup)List[index]; } }
+        /// <summary>The group on a column, or null.</summary>
+        public GridEXGroup this[GridEXColumn column] { get { foreach (GridEXGroup g in List) if (g.Column == column) return g; return null; } }
         public GridEXGroup Add(GridEXGroup group) { List.Add(group); return group; }
         public GridEXGroup Add(GridEXColumn column) { return Add(new GridEXGroup(column)); }
         public GridEXGroup Add(GridEXColumn column, SortOrder order) { return Add(new GridEXGroup(column, order)); }
@@ -585,6 +589,13 @@ namespace Janus.Windows.GridEX
         public GridEXFormatStyle FormatStyle { get; set; } = new GridEXFormatStyle();
         public GridEXFilterCondition FilterCondition { get { return filter; } set { filter = value; } }
 
+        public GridEXFormatCondition Clone()
+        {
+            var c = (GridEXFormatCondition)MemberwiseClone();
+            c.FormatStyle = FormatStyle == null ? null : FormatStyle.Copy();
+            return c;
+        }
+
         public bool Evaluate(GridEXRow row)
         {
             if (!Enabled) return false;
@@ -707,6 +718,15 @@ namespace Janus.Windows.GridEX
         public bool RowHeadersVisualStyle { get; set; } = true;
         public bool GroupRowsVisualStyle { get; set; } = true;
         public bool ScrollBarsVisualStyle { get; set; } = true;
+        public VisualStyle CardsStyle { get; set; }
+        public VisualStyle CheckBoxStyle { get; set; }
+        public VisualStyle ControlBorderStyle { get; set; }
+        public VisualStyle EditControlsStyle { get; set; }
+        public VisualStyle GroupByBoxStyle { get; set; }
+        public VisualStyle GroupRowsStyle { get; set; }
+        public VisualStyle HeadersStyle { get; set; }
+        public VisualStyle ScrollBarsStyle { get; set; }
+        public VisualStyle TreeGliphsStyle { get; set; }
         public bool FilterRowVisualStyle { get; set; } = true;
         public bool GroupByBoxVisualStyle { get; set; } = true;
     }

@@ -168,7 +168,12 @@ namespace Janus.Windows.ExplorerBar
         protected override void OnClearComplete() { owner.Changed(); }
     }
     /// <summary>Holds the controls shown inside a group.</summary>
-    public class ExplorerBarContainerControl : Panel { public ExplorerBarContainerControl() { } }
+    public class ExplorerBarContainerControl : Panel
+    {
+        public ExplorerBarContainerControl() { }
+        /// <summary>The group whose container this is.</summary>
+        public ExplorerBarGroup Group { get; internal set; }
+    }
 
     public class ExplorerBarGroup
     {
@@ -192,7 +197,9 @@ namespace Janus.Windows.ExplorerBar
         public Image Image { get; set; }
         public bool Container { get; set; }
         public int ContainerHeight { get; set; } = 100;
-        public ExplorerBarContainerControl ContainerControl { get { return container; } set { container = value; Changed(); } }
+        public ExplorerBarContainerControl ContainerControl { get { return container; } set { container = value; if (value != null) value.Group = this; Changed(); } }
+        public bool Enabled { get { return enabled; } set { enabled = value; if (container != null) container.Enabled = value; Changed(); } }
+        bool enabled = true;
         public UIStateStyles StateStyles { get; } = new UIStateStyles();
         public ExplorerBarItemCollection Items { get; private set; }
         internal void Changed() { owner?.Relayout(); }

@@ -102,6 +102,7 @@ namespace Janus.Windows.CalendarCombo
         public VisualStyle VisualStyle { get; set; }
         public new BorderStyle BorderStyle { get; set; }
         public Color FlatBorderColor { get; set; }
+        public Color DisabledBackColor { get; set; } = SystemColors.Control;
         public override Color BackColor { get { return backColor; } set { backColor = value; dtp.CalendarMonthBackground = value; } }
         public override Font Font { get { return base.Font; } set { base.Font = value; dtp.Font = value; } }
         public Calendar DropDownCalendar { get; } = new Calendar();

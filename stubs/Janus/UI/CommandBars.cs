@@ -97,15 +97,50 @@ namespace Janus.Windows.UI.CommandBars
         {
             get
             {
-                foreach (var i in items) { if (i is ToolStripTextBox tb) return tb.Text; if (i is ToolStripComboBox cb) return cb.SelectedItem ?? cb.Text; }
+                var d = Definition;
+                if (d != null && d != this) return d.ControlValue;
+                if (textBox != null) return textBox.Text;
+                if (combo != null) return combo.SelectedIndex >= 0 ? combo.SelectedValue : combo.Text;
                 return controlValue;
             }
             set
             {
+                var d = Definition;
+                if (d != null && d != this) { d.ControlValue = value; return; }
                 controlValue = value;
-                foreach (var i in items) { if (i is ToolStripTextBox tb) tb.Text = Convert.ToString(value); else if (i is ToolStripComboBox cb) cb.Text = Convert.ToString(value); }
-                ControlValueChanged?.Invoke(this, new CommandEventArgs(this));
+                if (textBox != null) textBox.Text = Convert.ToString(value);
+                else if (combo != null) { combo.SelectedValue = value; if (combo.SelectedIndex < 0 && combo.DropDownStyle != ComboBoxStyle.DropDownList) combo.Text = Convert.ToString(value); }
+                else ControlValueChanged?.Invoke(this, new CommandEventArgs(this));
             }
+        }
+
+        Janus.Windows.EditControls.UIComboBox combo;
+        TextBox textBox;
+        /// <summary>The combo box a ComboBoxCommand shows (created on first use).</summary>
+        public Janus.Windows.EditControls.UIComboBox GetUIComboBox()
+        {
+            if (combo == null)
+            {
+                var d = Definition;
+                if (d != null && d != this) return d.GetUIComboBox();
+                combo = new Janus.Windows.EditControls.UIComboBox();
+                combo.SelectedIndexChanged += (s, e) => { controlValue = combo.SelectedValue; ControlValueChanged?.Invoke(this, new CommandEventArgs(this)); };
+                combo.TextChanged += (s, e) => { if (combo.SelectedIndex < 0) ControlValueChanged?.Invoke(this, new CommandEventArgs(this)); };
+            }
+            return combo;
+        }
+        /// <summary>The text box a TextBoxCommand shows (created on first use).</summary>
+        public TextBox GetTextBox()
+        {
+            if (textBox == null)
+            {
+                var d = Definition;
+                if (d != null && d != this) return d.GetTextBox();
+                textBox = new TextBox { Width = ControlWidth > 0 ? ControlWidth : 100 };
+                textBox.TextChanged += (s, e) => { controlValue = textBox.Text; ControlValueChanged?.Invoke(this, new CommandEventArgs(this)); };
+                textBox.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) PerformClick(); };
+            }
+            return textBox;
         }
 
         public event CommandEventHandler Click;
@@ -214,16 +249,11 @@ namespace Janus.Windows.UI.CommandBars
                 case CommandType.Label:
                     item = new ToolStripLabel(); break;
                 case CommandType.TextBox: case CommandType.TextBoxCommand:
-                    var tb = new ToolStripTextBox { Text = Convert.ToString(controlValue) };
-                    if (ControlWidth > 0) tb.Width = ControlWidth;
-                    tb.TextChanged += (s, e) => { controlValue = tb.Text; ControlValueChanged?.Invoke(this, new CommandEventArgs(Definition ?? this)); };
-                    tb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) PerformClick(); };
-                    item = tb; break;
+                    item = new ToolStripControlHost(GetTextBox()); break;
                 case CommandType.ComboBoxCommand:
-                    var cb = new ToolStripComboBox { Text = Convert.ToString(controlValue) };
-                    if (ControlWidth > 0) cb.Width = ControlWidth;
-                    cb.SelectedIndexChanged += (s, e) => { controlValue = cb.SelectedItem; ControlValueChanged?.Invoke(this, new CommandEventArgs(Definition ?? this)); };
-                    item = cb; break;
+                    var cbx = GetUIComboBox();
+                    if (ControlWidth > 0) cbx.Width = ControlWidth;
+                    item = new ToolStripControlHost(cbx); break;
                 default:
                     var sub = EffectiveCommands;
                     if (sub.Count > 0 || CommandType == CommandType.Popup || CommandType == CommandType.Menu)
@@ -269,6 +299,8 @@ namespace Janus.Windows.UI.CommandBars
         public UICommand Add(string key, string text) { return Add(new UICommand(key, text)); }
         public void AddRange(UICommand[] cs) { foreach (var c in cs) Add(c); }
         public void Insert(int index, UICommand c) { List.Insert(index, c); }
+        /// <summary>Adds a separator at the end.</summary>
+        public UICommand AddSeparator() { return Add(new UICommand("Separator") { CommandType = CommandType.Separator }); }
         public void Remove(UICommand c) { List.Remove(c); }
         public void Remove(string key) { var c = this[key]; if (c != null) List.Remove(c); }
         public bool Contains(UICommand c) { return List.Contains(c); }
@@ -401,6 +433,8 @@ namespace Janus.Windows.UI.CommandBars
         public Point FloatingLocation { get; set; }
         public Size FloatingSize { get; set; }
         public bool Wrappable { get; set; }
+        public VisualStyle VisualStyle { get; set; }
+        public InheritableBoolean ShowToolTips { get { return ShowItemToolTips ? InheritableBoolean.True : InheritableBoolean.False; } set { ShowItemToolTips = value != InheritableBoolean.False; } }
         public bool FullRow { get; set; }
         public event CommandEventHandler CommandClick;
         internal void RaiseCommandClick(CommandEventArgs e) { CommandClick?.Invoke(this, e); }

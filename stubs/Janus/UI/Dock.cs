@@ -74,6 +74,8 @@ namespace Janus.Windows.UI.Dock
         public InheritableBoolean AutoHideButtonVisible { get; set; } = InheritableBoolean.Default;
         public bool AllowResize { get; set; } = true;
         public bool AutoHide { get; set; }
+        /// <summary>An auto-hidden panel that is shown (slid out) at the moment.</summary>
+        public bool AutoHideActive { get; set; }
         public Image Image { get; set; }
         public int ImageIndex { get; set; } = -1;
         public PanelImageAlignment ImageAlignment { get; set; }
@@ -87,6 +89,7 @@ namespace Janus.Windows.UI.Dock
         public UIFormatStyle InfoTextFormatStyle { get; } = new UIFormatStyle();
         public UIFormatStyle PanelFormatStyle { get; } = new UIFormatStyle();
         public string InfoText { get; set; }
+        public PanelVisualStyle VisualStyle { get; set; }
         public string ToolTipText { get; set; }
         public UIPanelGroup PanelGroup { get { return group; } }
         public UIPanelManager PanelManager { get { return manager; } }
@@ -173,6 +176,7 @@ namespace Janus.Windows.UI.Dock
         public void AddRange(UIPanelBase[] ps) { foreach (var p in ps) Add(p); }
         public void Remove(UIPanelBase panel) { if (items.Remove(panel) && owner is UIPanelGroup g) g.RemoveChild(panel); }
         public bool Contains(UIPanelBase panel) { return items.Contains(panel); }
+        public void Clear() { foreach (var p in items.ToArray()) Remove(p); }
         public int IndexOf(UIPanelBase panel) { return items.IndexOf(panel); }
         public IEnumerator GetEnumerator() { return items.ToArray().GetEnumerator(); }
         internal List<UIPanelBase> List { get { return items; } }
