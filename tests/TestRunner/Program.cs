@@ -61,9 +61,12 @@ static class Program
         string name = type.FullName + "." + test.Name + (arguments == null ? "" : "(" + string.Join(", ", arguments) + ")");
         try
         {
+            using (new NUnit.Framework.Internal.TestExecutionContext.IsolatedContext())
+            {
             foreach (MethodInfo m in With<SetUpAttribute>(type)) m.Invoke(fixture, null);
             try { test.Invoke(fixture, arguments); }
             finally { foreach (MethodInfo m in With<TearDownAttribute>(type)) m.Invoke(fixture, null); }
+            }
             passed++;
             Console.WriteLine("PASS " + name);
         }
