@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Article master (tbMaestroArticulo). A new article needs a code and a description and its code
 ''' must not exist yet; the calculation tasks serve planning and production.
 ''' </summary>
@@ -118,6 +118,14 @@ End Class
     Public CapacidadDiaria As Double
     Public LoteMinimo As Double
     Public Activo As Boolean
+    Public IDUDInterna2 As String
+    Public UDValoracion As Double
+    Public Compra As Boolean
+    Public Venta As Boolean
+    Public Fabrica As Boolean
+    Public Fantasma As Boolean
+    Public Configurable As Boolean
+    Public GestionPorNumeroSerie As Boolean
 
     Public Sub New()
     End Sub

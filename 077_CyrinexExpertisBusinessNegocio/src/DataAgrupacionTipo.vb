@@ -6,6 +6,13 @@ Option Compare Text
 <Serializable()> _
 Public Class DataAgrupacionTipo
 
+    Public Enum Agrupaciones
+        FechaEntrega
+        FechaTopeRespCantidadMarca
+        CantidadMarca
+        CantidadMarcaFecha
+    End Enum
+
     Public Datos As DataTable
     Public TipoAgrupacion As Integer
 

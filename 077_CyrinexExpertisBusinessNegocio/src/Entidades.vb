@@ -17,7 +17,7 @@ Public Class CentroGestion
     End Sub
 End Class
 
-Public Class CondicionPago
+Partial Public Class CondicionPago
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbMaestroCondicionPago"
     Public Sub New()
@@ -73,7 +73,7 @@ Public Class Subfamilia
     End Sub
 End Class
 
-Public Class UdMedida
+Partial Public Class UdMedida
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbMaestroUdMedida"
     Public Sub New()
@@ -113,7 +113,7 @@ Public Class ProveedorDireccion
     End Sub
 End Class
 
-Public Class ArticuloAlmacen
+Partial Public Class ArticuloAlmacen
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloAlmacen"
     Public Sub New()
@@ -121,7 +121,7 @@ Public Class ArticuloAlmacen
     End Sub
 End Class
 
-Public Class ArticuloProveedor
+Partial Public Class ArticuloProveedor
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloProveedor"
     Public Sub New()
@@ -145,7 +145,7 @@ Public Class ArticuloCodigoBarras
     End Sub
 End Class
 
-Public Class ArticuloUnidadAB
+Partial Public Class ArticuloUnidadAB
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloUnidadAB"
     Public Sub New()

@@ -59,7 +59,6 @@ namespace Cyrinex.Expertis.Business.General
         public string CCEfectosProveedor { get { return Valor("CCEP", p => p.CCEfectosProveedor()); } }
         public string CCArticulo { get { return Valor("CCA", p => p.CCArticulo()); } }
         public string CCBanco { get { return Valor("CCB", p => p.CCBanco()); } }
-        public string UdMedidaPredeterminada { get { return UDMedidaPredeterminada; } }
         public bool AplicarAnalitica { get { return Valor("AA", p => p.CAnaliticTipo() || p.CAnaliticGestion()); } }
         public bool Analitica { get { return AplicarAnalitica; } }
         public bool CAnaliticTipo { get { return Valor("CAT", p => p.CAnaliticTipo()); } }
