@@ -656,7 +656,8 @@ namespace Cyrinex.Expertis.Engine.BE
                                         SessionID = sessionID
                                     };
 
-            AdminData.SetData(access);
+            // xAccessLog is a system table and a login call has no session (so no data connection) yet.
+            AdminData.SetData(access, true);
         }
 
         private void UpdateLogAccess(Guid sessionID)

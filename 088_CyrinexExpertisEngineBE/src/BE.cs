@@ -42,6 +42,9 @@ namespace Cyrinex.Expertis.Engine.BE
     {
         private readonly IMessageSink mNextSink;
         private readonly bool _updateSessionLastUse;
+        // The ThreadContext of the call this sink is serving on the thread, if any.
+        [ThreadStatic]
+        private static ThreadContext s_callContext;
         
         #region IMessageSink Members
         IMessageCtrl IMessageSink.AsyncProcessMessage(IMessage msg, IMessageSink replySink)
@@ -66,6 +69,12 @@ namespace Cyrinex.Expertis.Engine.BE
                 )
                 return mNextSink.SyncProcessMessage(msg);
 
+            // A business object calling another while it serves a call: .NET Framework calls it
+            // directly in the caller's context, Mono sends it through this sink again. It goes on
+            // in the call's ThreadContext and transaction, as on .NET Framework.
+            if (s_callContext != null && s_callContext == ThreadContext.Current)
+                return mNextSink.SyncProcessMessage(msg);
+
             IMethodMessage mm = (IMethodMessage)msg;
             // Info may be null when the caller sent no session; the culture is then left unchanged
             // and null is passed to ThreadContext.Create.
@@ -76,6 +85,7 @@ namespace Cyrinex.Expertis.Engine.BE
             using (ThreadContext context = ThreadContext.Create(info, _updateSessionLastUse))
             {
                 context.Caption = mm.MethodBase.DeclaringType.FullName + "." + mm.MethodName;
+                s_callContext = context;
                 ApplicationService.RegisterProcess(context);
                 try
                 {
@@ -110,6 +120,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 {
                     // This runs on every path, also after a commit, so a transaction never stays
                     // open and the process is always unregistered.
+                    s_callContext = null;
                     AdminData.RollBackTx();
                     ApplicationService.UnRegisterProcess(context);
                 }

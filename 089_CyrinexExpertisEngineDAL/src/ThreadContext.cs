@@ -177,8 +177,9 @@ namespace Cyrinex.Expertis.Engine.DAL
                     "Se ha producido un intento de reemplazo de contexto del hilo de ejecución que podría producir perdida de datos.");
             }
 
-            var context = new ThreadContext();
+            // The session is looked up first: if that throws, no context is left on the thread.
             var session = sessionInformation != null ? SessionManager.GetSession(sessionInformation.Token, updateSessionLastUse) : null;
+            var context = new ThreadContext();
             // TokenInfo stays null when no session information is given or no session is found for
             // its token.
             context.TokenInfo = session != null ? session.TokenInfo.Clone() : null;

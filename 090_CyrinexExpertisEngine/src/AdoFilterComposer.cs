@@ -118,6 +118,14 @@ namespace Cyrinex.Expertis.Engine
 		}
 
 		/// <summary>
+		/// The condition of a Guid column in the syntax of a DataView's RowFilter.
+		/// </summary>
+		public static string ComposeGuidFilter(string fieldName, FilterOperator guidOperator, object value)
+		{
+			return new AdoFilterComposer().ComposeFilterItem(new GuidFilterItem(fieldName, guidOperator, value));
+		}
+
+		/// <summary>
 		/// A plain column name goes between brackets; one that already has them, or is an
 		/// expression, is left as it is.
 		/// </summary>

@@ -9,6 +9,8 @@ namespace Cyrinex.Expertis.Engine
         AllPrograms = 1,
         SimpleMntoProgrmas = 2,
         CIMntoPrograms = 3,
-        GridMntoPrograms = 4
+        GridMntoPrograms = 4,
+        // Names the Shell uses for the kinds of program.
+        SimpleMnto = SimpleMntoProgrmas, CIMntoBase = CIMntoPrograms, Grid = GridMntoPrograms
     }
 }

@@ -1,5 +1,6 @@
 using System;
 using System.Collections;
+using System.Collections.Generic;
 using System.Data;
 using System.Runtime.Serialization;
 
@@ -7,10 +8,12 @@ namespace Cyrinex.Expertis.Engine
 {
     /// <summary>
     /// Values of one record by column name, as the business rules receive and return them. Names are
-    /// matched ignoring case; a name that is not there reads as null.
+    /// matched ignoring case; a name that is not there reads as null. The screens handle it as a
+    /// Dictionary(Of String, Object); the engine walks it as the DictionaryEntry items of a
+    /// dictionary and reaches it by keys typed as object.
     /// </summary>
     [Serializable]
-    public class BusinessData : Hashtable, IPropertyAccessor
+    public class BusinessData : Dictionary<string, object>, IPropertyAccessor
     {
         public BusinessData() : base(StringComparer.InvariantCultureIgnoreCase)
         {
@@ -39,29 +42,45 @@ namespace Cyrinex.Expertis.Engine
         {
         }
 
-        #region IPropertyAccessor
-
-        bool IPropertyAccessor.Contains(string key)
+        /// <summary>
+        /// The value of the name, or null when the record has no such name.
+        /// </summary>
+        public new object this[string key]
         {
-            return base.ContainsKey(key);
+            get
+            {
+                object value;
+                return TryGetValue(key, out value) ? value : null;
+            }
+            set
+            {
+                base[key] = value;
+            }
         }
 
-        bool IPropertyAccessor.ContainsKey(string key)
+        public bool Contains(string key)
         {
-            return base.ContainsKey(key);
+            return ContainsKey(key);
         }
 
-        object IPropertyAccessor.this[string key]
+        public bool ContainsKey(object key)
         {
-            get { return base[key]; }
-            set { base[key] = value; }
+            string name = key as string;
+            return name != null && base.ContainsKey(name);
         }
 
-        void IPropertyAccessor.Add(string key, object value)
+        public object this[object key]
         {
-            base.Add(key, value);
+            get { return this[(string)key]; }
+            set { this[(string)key] = value; }
         }
 
-        #endregion
+        /// <summary>
+        /// Walks the values as DictionaryEntry items (name and value).
+        /// </summary>
+        public new IDictionaryEnumerator GetEnumerator()
+        {
+            return ((IDictionary)this).GetEnumerator();
+        }
     }
 }

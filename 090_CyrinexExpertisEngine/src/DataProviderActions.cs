@@ -19,7 +19,14 @@ namespace Cyrinex.Expertis.Engine
         Refresh = 9,
         // Other names the data providers use for the same navigation: the first, last, next,
         // previous or a given record, and the schema alone (no rows).
-        First = GoFirst, Last = GoLast, Next = GoNext, Previous = GoPrevious, Specific = GoRecord, NoRows = SchemaOnly
+        First = GoFirst, Last = GoLast, Next = GoNext, Previous = GoPrevious, Specific = GoRecord, NoRows = SchemaOnly,
+        // Names the screens use: a new record, moving to a chosen record, all the data (also when
+        // asking a control which data it needs)...
+        AddNew = NewRecord, Navigate = GoRecord, Both = All, Qualified = All, AllActions = All, RetrieveData = All,
+        Requery = Refresh, UpdateData = Update,
+        // ... no action at all, and the first load of a form's data.
+        None = -1,
+        Initialize = 10, Load = Initialize
 			}
 			#endregion
 }

@@ -7,7 +7,9 @@ namespace Cyrinex.Expertis.Engine
 	{
 		Default,
 		Yes,
-		No
+		No,
+		// The report service the screens name.
+		CrystalEnterprise = Yes
 	}
 
 	/// <summary>
@@ -19,7 +21,9 @@ namespace Cyrinex.Expertis.Engine
 		/// EntityMode and FormMode select how access to a form is checked.
 		/// </summary>
 		EntityMode,
-		FormMode
+		FormMode,
+		// Names the screens use.
+		Standard = EntityMode, Activate = EntityMode, Form = FormMode
 	}
 
 }

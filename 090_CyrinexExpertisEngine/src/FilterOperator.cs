@@ -20,7 +20,25 @@ namespace Cyrinex.Expertis.Engine
         NotEqual = 5,
         // Other names the data providers' composers use for the same operators.
         Greater = GreaterThan, GreaterOrEqual = GreaterThanOrEqual, MajorEqualThan = GreaterThanOrEqual,
-        Less = LessThan, LessOrEqual = LessThanOrEqual, MinorEqualThan = LessThanOrEqual
+        Less = LessThan, LessOrEqual = LessThanOrEqual, MinorEqualThan = LessThanOrEqual,
+        // Names the search control uses; it keeps search operators (ASearchFilterOperator) in
+        // the same numbers: none chosen yet, and the date range.
+        Equality = Equal, GreatherThanOrEqual = GreaterThanOrEqual,
+        Undefined = -1, CurrentWeek = 19,
+        // Names the screens use for the same comparisons.
+        ExactEqual = Equal, IgualQue = Equal,
+        Different = NotEqual, Distinct = NotEqual, DistinctTo = NotEqual, Unequal = NotEqual,
+        MoreThan = GreaterThan, More = GreaterThan, BiggerThan = GreaterThan, GraterThan = GreaterThan, MajorThan = GreaterThan,
+        MoreThanOrEqual = GreaterThanOrEqual, MoreOrEqual = GreaterThanOrEqual, MoreOrEqualThan = GreaterThanOrEqual,
+        MoreEqual = GreaterThanOrEqual, MoreEqualThan = GreaterThanOrEqual, MoreThanEqual = GreaterThanOrEqual,
+        BiggerOrEqual = GreaterThanOrEqual, BiggerOrEqualThan = GreaterThanOrEqual, BiggerEqualThan = GreaterThanOrEqual,
+        BiggerThanEqual = GreaterThanOrEqual, BiggerThanOrEqual = GreaterThanOrEqual, GreaterEqual = GreaterThanOrEqual,
+        GreaterOrEqualThan = GreaterThanOrEqual, GreaterThanEqual = GreaterThanOrEqual, GreatOrEqualThan = GreaterThanOrEqual,
+        GreatherOrEqualThat = GreaterThanOrEqual, MajorOrEqual = GreaterThanOrEqual,
+        Minor = LessThan, SmallerThan = LessThan,
+        LessEqual = LessThanOrEqual, LessEqualThan = LessThanOrEqual, LessOrEqualThan = LessThanOrEqual,
+        LessThanEqual = LessThanOrEqual, LesserThanOrEqual = LessThanOrEqual, MinorOrEqual = LessThanOrEqual,
+        SmallerOrEqual = LessThanOrEqual, SmallerOrEqualThat = LessThanOrEqual, SmallerThanOrEqual = LessThanOrEqual
     }
     #endregion
 }

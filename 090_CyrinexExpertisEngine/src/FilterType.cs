@@ -18,7 +18,11 @@ namespace Cyrinex.Expertis.Engine
         // The callers also call text filters Text.
         Text = String,
         // ... and date filters Date.
-        Date = DateTime
+        Date = DateTime,
+        // ... and the search controls DateType (NoLike for a date range), StringType, Numerica and SiNo.
+        DateType = DateTime, NoLike = DateTime, StringType = String, Numerica = Numeric, SiNo = Boolean,
+        // ... and the screens Number, Integer, Bool and DateOnly.
+        Number = Numeric, Integer = Numeric, Bool = Boolean, DateOnly = DateTime
     }
     #endregion
 }

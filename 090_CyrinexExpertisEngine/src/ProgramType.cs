@@ -9,6 +9,8 @@ namespace Cyrinex.Expertis.Engine
         /// Explicit values 0 and 1.
         /// </summary>
         WindowsForm = 0,
-        WebForm = 1
+        WebForm = 1,
+        // Names the Shell uses.
+        Form = WindowsForm, Web = WebForm
     }
 }

@@ -7,6 +7,8 @@ namespace Cyrinex.Expertis.Engine
         /// </summary>
         NoRelation = 0,
         ChildMode = 1,
-        ComplementaryMode = 2
+        ComplementaryMode = 2,
+        // Names the controls use for data read on its own, not linked to the primary record.
+        None = NoRelation, Empty = NoRelation, Master = NoRelation, All = NoRelation, Lookup = NoRelation, Parent = NoRelation
     }
 }

@@ -13,6 +13,15 @@ namespace Cyrinex.Expertis.Engine
         SelectionCriteria=3,
         AssistantTable=4,
         FilterLess=5,
-        Custom=6
+        Custom=6,
+        // Names the screens use: the current or chosen record, data given by the program (a
+        // grid, a list, a tree...), the selection the user makes, the auxiliary table of
+        // temporary rows, a report without profile filter, and the report builder.
+        ReportActualRecord = CurrentRecord, RecordReport = CurrentRecord,
+        ListReport = Recordset, Horizontal = Recordset, Vertical = Recordset, Tree = Recordset,
+        ReportAnyData = SelectionCriteria, CrystalReport = SelectionCriteria,
+        TemporaryFiles = AssistantTable, AuxiliarTable = AssistantTable, TableReport = AssistantTable, ReportSelectedRows = AssistantTable,
+        ReportFrame = FilterLess,
+        ReportBuilder = Custom
 	}
 }

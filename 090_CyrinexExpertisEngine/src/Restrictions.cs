@@ -20,7 +20,15 @@ namespace Cyrinex.Expertis.Engine
 		DenyRead = 1,
 		DenyInsert = 2,
 		DenyUpdate = 4,
-		DenyDelete = 8
+		DenyDelete = 8,
+		// Names the screens use: reading denied (also for lists and lookups), writing denied, new
+		// records denied, deleting denied, only new records allowed, and read only.
+		DeniedRead = DenyRead, FORMPROHIBITED = DenyRead, NoRetrieve = DenyRead, NotViewInList = DenyRead, AllowSelect = DenyRead,
+		DeniedWrite = DenyUpdate, DenyEdit = DenyUpdate, AllowUpdate = DenyUpdate,
+		DenyNew = DenyInsert, NEWPROHIBITED = DenyInsert,
+		DELETEPROHIBITED = DenyDelete,
+		NewOnly = DenyUpdate | DenyDelete,
+		ReadOnly = DenyInsert | DenyUpdate | DenyDelete
 		}
 		#endregion
 
@@ -36,7 +44,11 @@ namespace Cyrinex.Expertis.Engine
 		/// </summary>
 		None = 0,
 		DenyRead = 1,
-		DenyUpdate = 2
+		DenyUpdate = 2,
+		// Names the controls use: no restriction, a field shown but not editable, and a hidden one.
+		Normal = None, NoRestriction = None, Zero = None,
+		ReadOnly = DenyUpdate, Disabled = DenyUpdate, BlockEdit = DenyUpdate, TextBox = DenyUpdate,
+		Hidden = DenyRead, NoVisible = DenyRead, NotVisible = DenyRead, Invisible = DenyRead, Deny = DenyRead, Denied = DenyRead
 		}
 		#endregion
 

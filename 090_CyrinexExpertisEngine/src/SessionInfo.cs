@@ -45,6 +45,15 @@ namespace Cyrinex.Expertis.Engine
 		/// <summary>
 		/// All the listed information.
 		/// </summary>
-		All						= 0x0007F
+		All						= 0x0007F,
+		/// <summary>
+		/// Name the Shell uses for BusinessVersions.
+		/// </summary>
+		Versions				= BusinessVersions,
+		/// <summary>
+		/// What the Shell asks for when a user opens a session (or changes user or company):
+		/// everything.
+		/// </summary>
+		User					= All
 	}
 }

@@ -21,6 +21,12 @@ namespace CrystalDecisions.CrystalReports.Engine
         public InvalidArgumentException(string message, Exception inner) : base(message, inner) { }
     }
 
+    public class InternalException : Exception
+    {
+        public InternalException(string message) : base(message) { }
+        public InternalException(string message, Exception inner) : base(message, inner) { }
+    }
+
     public class LoadSaveReportException : Exception
     {
         public LoadSaveReportException(string message) : base(message) { }

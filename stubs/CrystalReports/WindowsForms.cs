@@ -79,7 +79,7 @@ namespace CrystalDecisions.Windows.Forms
                         document = new ReportDocument();
                         document.Load((string)value);
                     }
-                    m_text.Text = document == null ? string.Empty : document.Describe(ExportFormatType.Text).Replace("\n", Environment.NewLine);
+                    m_text.Text = document == null ? string.Empty : document.Describe(ExportFormatType.Text);
                 }
                 catch (Exception ex)
                 {
