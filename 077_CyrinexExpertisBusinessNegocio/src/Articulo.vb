@@ -25,7 +25,7 @@ Public Class Articulo
     <Task()> Public Shared Sub ValidarClavePrimaria(ByVal data As DataRow, ByVal services As ServiceProvider)
         If data.RowState = DataRowState.Added Then
             Dim dt As DataTable = New Articulo().SelOnPrimaryKey(data("IDArticulo"))
-            If dt.Rows.Count > 0 Then ApplicationService.GenerateError("El Artículo {0} ya existe.", Quoted(data("IDArticulo")))
+            If dt.Rows.Count > 0 Then ApplicationService.GenerateError("El Artículo | ya existe.", Quoted(data("IDArticulo")))
         End If
     End Sub
 
@@ -126,6 +126,9 @@ End Class
     Public Fantasma As Boolean
     Public Configurable As Boolean
     Public GestionPorNumeroSerie As Boolean
+    Public Kit As Boolean
+    Public PesoNeto As Double
+    Public PesoBruto As Double
 
     Public Sub New()
     End Sub
@@ -139,7 +142,7 @@ End Class
         If dt.Rows.Count > 0 Then
             Me.Fill(dt.Rows(0))
         Else
-            ApplicationService.GenerateError("El Artículo {0} no existe.", Quoted(PrimaryKey(0)))
+            ApplicationService.GenerateError("El Artículo | no existe.", Quoted(PrimaryKey(0)))
         End If
     End Sub
 End Class

@@ -26,7 +26,7 @@ Public Class Cliente
     <Task()> Public Shared Sub ValidarClavePrimaria(ByVal data As DataRow, ByVal services As ServiceProvider)
         If data.RowState = DataRowState.Added Then
             Dim dt As DataTable = New Cliente().SelOnPrimaryKey(data("IDCliente"))
-            If dt.Rows.Count > 0 Then ApplicationService.GenerateError("El Cliente {0} ya existe.", Quoted(data("IDCliente")))
+            If dt.Rows.Count > 0 Then ApplicationService.GenerateError("El Cliente | ya existe.", Quoted(data("IDCliente")))
         End If
     End Sub
 
@@ -103,7 +103,7 @@ End Class
         If dt.Rows.Count > 0 Then
             Me.Fill(dt.Rows(0))
         Else
-            ApplicationService.GenerateError("El Cliente {0} no existe.", Quoted(PrimaryKey(0)))
+            ApplicationService.GenerateError("El Cliente | no existe.", Quoted(PrimaryKey(0)))
         End If
     End Sub
 End Class
@@ -131,7 +131,7 @@ Public Class Proveedor
         If Length(data("DescProveedor")) = 0 Then ApplicationService.GenerateError("La Razón Social es un dato obligatorio.")
         If data.RowState = DataRowState.Added Then
             If New Proveedor().SelOnPrimaryKey(data("IDProveedor")).Rows.Count > 0 Then
-                ApplicationService.GenerateError("El Proveedor {0} ya existe.", Quoted(data("IDProveedor")))
+                ApplicationService.GenerateError("El Proveedor | ya existe.", Quoted(data("IDProveedor")))
             End If
         End If
     End Sub
@@ -164,7 +164,7 @@ End Class
         If dt.Rows.Count > 0 Then
             Me.Fill(dt.Rows(0))
         Else
-            ApplicationService.GenerateError("El Proveedor {0} no existe.", Quoted(PrimaryKey(0)))
+            ApplicationService.GenerateError("El Proveedor | no existe.", Quoted(PrimaryKey(0)))
         End If
     End Sub
 End Class

@@ -111,6 +111,15 @@ Partial Public Class ArticuloProveedor
     End Function
 End Class
 
+''' <summary>The quantity scales of an article's supplier price (tbArticuloProveedorLinea): from QDesde on, its price and discounts.</summary>
+Public Class ArticuloProveedorLinea
+    Inherits BusinessHelper
+    Private Const cnEntidad As String = "tbArticuloProveedorLinea"
+    Public Sub New()
+        MyBase.New(cnEntidad)
+    End Sub
+End Class
+
 ''' <summary>An article as bought from a supplier (tbArticuloProveedor row); keyed by supplier and article.</summary>
 <Serializable()> Public Class ArticuloProveedorInfo
     Inherits ClassEntityInfo
@@ -239,7 +248,7 @@ Public Class UsuarioCentroGestion
 End Class
 
 ''' <summary>Tasks shared by the documents of sales and purchases.</summary>
-Public Class ProcesoComunes
+Partial Public Class ProcesoComunes
 
     <Serializable()> Public Class DataValidarContadorEntidad
         Public IDContador As String

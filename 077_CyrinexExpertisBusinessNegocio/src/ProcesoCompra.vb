@@ -58,7 +58,7 @@ Public Class ProcesoCompra
         f.Add(New StringFilterItem("IDProveedor", data.IDProveedor))
         f.Add(New StringFilterItem("IDArticulo", data.IDArticulo))
         f.Add(New NumberFilterItem("QDesde", FilterOperator.LessThanOrEqual, data.Cantidad))
-        Dim dt As DataTable = New BusinessHelper("tbArticuloProveedorLinea").Filter(f, "QDesde DESC")
+        Dim dt As DataTable = New ArticuloProveedorLinea().Filter(f, "QDesde DESC")
         If dt.Rows.Count > 0 Then
             t.Precio = Nz(dt.Rows(0)("Precio"), 0)
             t.Dto1 = Nz(dt.Rows(0)("Dto1"), 0)

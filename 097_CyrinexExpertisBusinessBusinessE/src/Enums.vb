@@ -846,6 +846,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         accNoFacturado
         accParcFacturado
         accFacturado
+        Aprobado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1125,6 +1126,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enummcAgrupAlbaran
         mcCliente
         mcPedido
+        Cliente = mcCliente
+        Pedido = mcPedido
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -213,7 +213,7 @@ namespace Cyrinex.Expertis.Business.General
         public static string CounterValueID(string data, ServiceProvider services)
         {
             CounterTx tx = CounterValueTx(data, services);
-            BusinessHelper.UpdateTable(cnEntidad, tx.DtCounter);
+            BusinessHelper.UpdateTable(typeof(Contador).Name, tx.DtCounter);
             return tx.strCounterValue;
         }
 
@@ -234,7 +234,7 @@ namespace Cyrinex.Expertis.Business.General
                 DataTable used = data.TargetClass.Filter(new StringFilterItem(data.TargetField, valor));
                 if (used == null || used.Rows.Count == 0) break;
             }
-            BusinessHelper.UpdateTable(cnEntidad, counter.Table);
+            BusinessHelper.UpdateTable(typeof(Contador).Name, counter.Table);
             return valor;
         }
 
