@@ -6,6 +6,8 @@ namespace Cyrinex.Expertis.Engine
     public enum BackgroundImageMode
     {
         Normal = 0,
-        Strech = 1
+        Strech = 1,
+        // The Shell's name for the image stretched to the window.
+        MosaicExtended = Strech
     }
 }

@@ -116,7 +116,7 @@ namespace Cyrinex.Expertis.Engine
 
         /// <summary>
         /// Compares two values as the database sees them: null and DBNull are equal, numbers are
-        /// compared by value whatever their type, byte arrays by content, and a value of another type
+        /// compared by value whatever their type, arrays element by element, and a value of another type
         /// is converted to the type of the first before comparing.
         /// </summary>
         public static bool AreEquals(object value1, object value2)
@@ -140,17 +140,18 @@ namespace Cyrinex.Expertis.Engine
                 }
             }
 
-            byte[] bytes1 = value1 as byte[];
-            byte[] bytes2 = value2 as byte[];
-            if (bytes1 != null || bytes2 != null)
+            Array array1 = value1 as Array;
+            Array array2 = value2 as Array;
+            if (array1 != null && array2 != null && array1.Rank == 1 && array2.Rank == 1)
             {
-                if (bytes1 == null || bytes2 == null || bytes1.Length != bytes2.Length)
+                // Arrays (binary data, key values...) are equal when every element is.
+                if (array1.Length != array2.Length)
                 {
                     return false;
                 }
-                for (int i = 0; i < bytes1.Length; i++)
+                for (int i = 0; i < array1.Length; i++)
                 {
-                    if (bytes1[i] != bytes2[i])
+                    if (!AreEquals(array1.GetValue(array1.GetLowerBound(0) + i), array2.GetValue(array2.GetLowerBound(0) + i)))
                     {
                         return false;
                     }
@@ -407,12 +408,27 @@ namespace Cyrinex.Expertis.Engine
             }
         }
 
+        /// <summary>
+        /// The object kept in the file; the default (Nothing) when there is no file or its content
+        /// is not such an object, so callers start afresh.
+        /// </summary>
         public static T DeserializeFromXmlFile<T>(string fileName)
         {
+            if (string.IsNullOrEmpty(fileName) || !File.Exists(fileName))
+            {
+                return default(T);
+            }
             XmlSerializer serializer = new XmlSerializer(typeof(T));
             using (StreamReader reader = new StreamReader(fileName, true))
             {
-                return (T)serializer.Deserialize(reader);
+                try
+                {
+                    return (T)serializer.Deserialize(reader);
+                }
+                catch (InvalidOperationException)
+                {
+                    return default(T);
+                }
             }
         }
 

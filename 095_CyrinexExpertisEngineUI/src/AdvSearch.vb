@@ -86,6 +86,12 @@ Public Class AdvSearch
         End Get
     End Property
 
+    Private ReadOnly Property INeedData_NeededData(ByVal action As DataProviderActions) As RelatedData Implements INeedData.NeededData
+        Get
+            Return NeededData(action)
+        End Get
+    End Property
+
     Friend ReadOnly Property NeededData(Optional ByVal Action As DataProviderActions = DataProviderActions.All) As RelatedData
         Get
             ' This returns Nothing when the related data does not validate.

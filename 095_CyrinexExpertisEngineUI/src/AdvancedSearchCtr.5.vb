@@ -256,7 +256,7 @@ Partial Public Class AdvancedSearchCtr
             DirectCast(ctr, DateRange).value = oDfoi.Value3
         End If
         AddHandler ctr.Validated, AddressOf FilterValueChanged
-        If oDfoi.Operator = OperatorID.Between Then
+        If oDfoi.Operator = ASearchFilterOperator.Between Then
             CreateBetweenControl(oDfoi)
         End If
         ' The autosized label can reach past x 120. Sending it back keeps the operator and value

@@ -38,15 +38,15 @@ Partial Public Class AdvancedSearchUtility
     ''' Only the root search's events reach the host; nested searches wire only create and
     ''' close.
     ''' </summary>
-    Private Sub AdvancedSearchCtr2_NotInList(ByVal sender As Object, ByVal e As Interfaces.NotInListEventArgs) Handles AdvancedSearchCtr2.NotInList
+    Private Sub AdvancedSearchCtr2_NotInList(ByVal sender As Object, ByVal e As NotInListEventArgs) Handles AdvancedSearchCtr2.NotInList
         OnNotInList(e)
     End Sub
 
-    Private Sub AdvancedSearchCtr2_SelectionChanged(ByVal sender As Object, ByVal e As Interfaces.AdvSearchSelectionChangedEventArgs) Handles AdvancedSearchCtr2.SelectionChanged
+    Private Sub AdvancedSearchCtr2_SelectionChanged(ByVal sender As Object, ByVal e As AdvSearchSelectionChangedEventArgs) Handles AdvancedSearchCtr2.SelectionChanged
         OnSelectionChanged(e)
     End Sub
 
-    Private Sub AdvancedSearchCtr2_SetPredefinedFilter(ByVal sender As Object, ByVal e As Interfaces.AdvSearchFilterEventArgs) Handles AdvancedSearchCtr2.SetPredefinedFilter
+    Private Sub AdvancedSearchCtr2_SetPredefinedFilter(ByVal sender As Object, ByVal e As AdvSearchFilterEventArgs) Handles AdvancedSearchCtr2.SetPredefinedFilter
         OnSetPredefinedFilter(e)
     End Sub
 
@@ -54,12 +54,12 @@ Partial Public Class AdvancedSearchUtility
     ''' This handler is also wired to every nested search, so nesting can go any number of
     ''' levels deep. The host is notified before the new search is added and shown.
     ''' </summary>
-    Private Sub AdvancedSearch1_CreatingNewAdvSearch(ByVal sender As Object, ByRef e As Interfaces.AdvSearchCreateEventArgs) Handles AdvancedSearchCtr2.CreatingNewAdvSearch
+    Private Sub AdvancedSearch1_CreatingNewAdvSearch(ByVal sender As Object, ByRef e As AdvSearchCreateEventArgs) Handles AdvancedSearchCtr2.CreatingNewAdvSearch
         OnCreateNewAdvSearch(e)
         AddCreatedAdvSearchToPanel(sender, e)
     End Sub
 
-    Private Sub AddCreatedAdvSearchToPanel(ByVal sender As Object, ByRef e As Interfaces.AdvSearchCreateEventArgs)
+    Private Sub AddCreatedAdvSearchToPanel(ByVal sender As Object, ByRef e As AdvSearchCreateEventArgs)
         ' Every nested search shares the same container. Fill docking and BringToFront make
         ' the newest one cover its parent.
         Me.uiPanel0Container.Controls.Add(e.CreatedDynamicSearch)
@@ -74,12 +74,12 @@ Partial Public Class AdvancedSearchUtility
         ActiveAdvancedSearch = e.CreatedDynamicSearch
     End Sub
 
-    Private Sub AdvancedSearchCtr2_ClosingNewAdvSearch(ByVal sender As Object, ByRef e As Interfaces.AdvSearchCreateEventArgs) Handles AdvancedSearchCtr2.ClosingNewAdvSearch
+    Private Sub AdvancedSearchCtr2_ClosingNewAdvSearch(ByVal sender As Object, ByRef e As AdvSearchCreateEventArgs) Handles AdvancedSearchCtr2.ClosingNewAdvSearch
         OnClosingNewAdvSearch(e)
         SetSelectedValue(sender, e)
     End Sub
 
-    Private Sub SetSelectedValue(ByVal sender As Object, ByRef e As Interfaces.AdvSearchCreateEventArgs)
+    Private Sub SetSelectedValue(ByVal sender As Object, ByRef e As AdvSearchCreateEventArgs)
         ' A value is copied back only when there is a source control and a selected row. Only
         ' the first selected row is used.
         If e.CreatedDynamicSearch.SourceObject IsNot Nothing AndAlso e.CreatedDynamicSearch.SelectedRow IsNot Nothing Then
@@ -96,30 +96,30 @@ Partial Public Class AdvancedSearchUtility
 #End Region
 
 #Region " Parte del AdvancedSearch relacionada con el control Contenedor (AdvancedSearchCtr) "
-    Public Event CreatingNewAdvSearch(ByVal sender As Object, ByRef e As Interfaces.AdvSearchCreateEventArgs)
-    Protected Sub OnCreateNewAdvSearch(ByVal e As Interfaces.AdvSearchCreateEventArgs)
+    Public Event CreatingNewAdvSearch(ByVal sender As Object, ByRef e As AdvSearchCreateEventArgs)
+    Protected Sub OnCreateNewAdvSearch(ByVal e As AdvSearchCreateEventArgs)
         RaiseEvent CreatingNewAdvSearch(Me, e)
     End Sub
 
-    Public Event ClosingNewAdvSearch(ByVal sender As Object, ByRef e As Interfaces.AdvSearchCreateEventArgs)
-    Protected Sub OnClosingNewAdvSearch(ByVal e As Interfaces.AdvSearchCreateEventArgs)
+    Public Event ClosingNewAdvSearch(ByVal sender As Object, ByRef e As AdvSearchCreateEventArgs)
+    Protected Sub OnClosingNewAdvSearch(ByVal e As AdvSearchCreateEventArgs)
         RaiseEvent ClosingNewAdvSearch(Me, e)
     End Sub
 
-    Public Event NotInList(ByVal sender As Object, ByVal e As Interfaces.NotInListEventArgs)
-    Protected Sub OnNotInList(ByVal e As Interfaces.NotInListEventArgs)
+    Public Event NotInList(ByVal sender As Object, ByVal e As NotInListEventArgs)
+    Protected Sub OnNotInList(ByVal e As NotInListEventArgs)
         ' The root search is passed as sender, not this control. The create and close events
         ' pass Me.
         RaiseEvent NotInList(Me.AdvancedSearchCtr2, e)
     End Sub
 
-    Public Event SetPredefinedFilter(ByVal sender As Object, ByVal e As Interfaces.AdvSearchFilterEventArgs)
-    Protected Sub OnSetPredefinedFilter(ByVal e As Interfaces.AdvSearchFilterEventArgs)
+    Public Event SetPredefinedFilter(ByVal sender As Object, ByVal e As AdvSearchFilterEventArgs)
+    Protected Sub OnSetPredefinedFilter(ByVal e As AdvSearchFilterEventArgs)
         RaiseEvent SetPredefinedFilter(Me.AdvancedSearchCtr2, e)
     End Sub
 
-    Public Event SelectionChanged(ByVal sender As Object, ByVal e As Interfaces.AdvSearchSelectionChangedEventArgs)
-    Protected Sub OnSelectionChanged(ByVal e As Interfaces.AdvSearchSelectionChangedEventArgs)
+    Public Event SelectionChanged(ByVal sender As Object, ByVal e As AdvSearchSelectionChangedEventArgs)
+    Protected Sub OnSelectionChanged(ByVal e As AdvSearchSelectionChangedEventArgs)
         RaiseEvent SelectionChanged(Me.AdvancedSearchCtr2, e)
     End Sub
 #End Region

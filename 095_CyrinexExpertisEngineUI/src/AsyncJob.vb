@@ -72,7 +72,7 @@ Public Class AsyncJob
     Private Sub ShowUIError(ex As Exception)
         ' The message box is queued on the UI thread without waiting, so the worker thread
         ' ends right away.
-        Engine.ExpertisApp.BeginUIInvoke(Sub() MessageBox.Show(ex.Message, "Error en proceso asíncrono"))
+        ExpertisApp.BeginUIInvoke(Sub() MessageBox.Show(ex.Message, "Error en proceso asíncrono"))
     End Sub
 
     Public Function IsAlive() As Boolean

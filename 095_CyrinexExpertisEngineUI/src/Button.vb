@@ -51,7 +51,7 @@ Public Class Button : Inherits Janus.Windows.EditControls.UIButton
                 MyBase.Text = Value
             Else
                 Me._originalText = Value
-                MyBase.Text = Engine.ExpertisApp.Traslate(Value)
+                MyBase.Text = ExpertisApp.Traslate(Value)
             End If
         End Set
     End Property
@@ -77,7 +77,7 @@ Public Class Button : Inherits Janus.Windows.EditControls.UIButton
     Public Shadows Sub RefreshTranslations() Implements ITranslated.RefreshTranslations
         ' Writes MyBase.Text directly. Going through Text would overwrite _originalText with the
         ' already translated caption.
-        MyBase.Text = Engine.ExpertisApp.Traslate(Me._originalText)
+        MyBase.Text = ExpertisApp.Traslate(Me._originalText)
     End Sub
 
 

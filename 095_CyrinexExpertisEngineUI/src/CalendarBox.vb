@@ -316,8 +316,8 @@ Public Class CalendarBox : Inherits Janus.Windows.CalendarCombo.CalendarCombo : 
     Public Sub Translate()
         ' Captions of the Today and Null buttons go through the application translation.
         If Not Me.DesignMode Then
-            MyBase.TodayButtonText = Engine.ExpertisApp.Traslate("Hoy")
-            MyBase.NullButtonText = Engine.ExpertisApp.Traslate("Ninguno")
+            MyBase.TodayButtonText = ExpertisApp.Traslate("Hoy")
+            MyBase.NullButtonText = ExpertisApp.Traslate("Ninguno")
         End If
     End Sub
 

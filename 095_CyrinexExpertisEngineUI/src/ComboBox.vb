@@ -499,6 +499,12 @@ Public Class ComboBox
 
     End Sub
 
+    Private ReadOnly Property INeedData_NeededData(ByVal action As DataProviderActions) As RelatedData Implements INeedData.NeededData
+        Get
+            Return NeededData(action)
+        End Get
+    End Property
+
     Friend ReadOnly Property NeededData(Optional ByVal action As DataProviderActions = DataProviderActions.Initialize) As RelatedData
         Get
             ' Returns Nothing when retrieval is off or when the request fails Validate, and

@@ -103,6 +103,12 @@ Public Class CounterTextBox
         End Get
     End Property
 
+    Private ReadOnly Property INeedData_NeededData(ByVal action As DataProviderActions) As RelatedData Implements INeedData.NeededData
+        Get
+            Return NeededData(action)
+        End Get
+    End Property
+
     ''' <summary>
     ''' Necesidad de datos para las relaciones necesarias.
     ''' </summary>

@@ -1825,7 +1825,7 @@ Public Class FormBase
             strEntityName = Me.EntityName
             objRetrieveData = mobjRetrieveData
         Else
-            strEntityName = dataItem.Item(DataProviderActions.Initialize).EntityName
+            strEntityName = dataItem(DataProviderActions.Initialize).EntityName
         End If
         ' A table with no entity name gets no rule call. CallBusinessRules returns Nothing for
         ' an empty name as well, so this also skips raising BusinessCalling.

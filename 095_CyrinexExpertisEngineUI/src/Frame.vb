@@ -87,11 +87,11 @@ Partial Public Class Frame
 #Region "ITransalted"
     Private _originalText As String
 
-    Public Function GetTranslations() As Engine.TranslationEntry() Implements Engine.ITranslated.GetTranslations
+    Public Function GetTranslations() As Engine.TranslationEntry() Implements ITranslated.GetTranslations
         Return New TranslationEntry() {New TranslationEntry With {.DesignText = _originalText, .Translation = Text}}
     End Function
 
-    Public Sub RefreshTranslations() Implements Engine.ITranslated.RefreshTranslations
+    Public Sub RefreshTranslations() Implements ITranslated.RefreshTranslations
         ' The caption is translated again from the stored design text. If Text was never set
         ' at runtime, that text is Nothing.
         MyBase.Text = ExpertisApp.Traslate(_originalText)

@@ -305,6 +305,12 @@ Partial Public Class Grid
         End Get
     End Property
 
+    Private ReadOnly Property INeedData_NeededData(ByVal action As DataProviderActions) As RelatedData Implements INeedData.NeededData
+        Get
+            Return NeededData(action)
+        End Get
+    End Property
+
     Public ReadOnly Property NeededData(Optional ByVal action As DataProviderActions = DataProviderActions.Both) As RelatedData
         Get
             ' This returns Nothing for manually requeried grids or when the relation data does

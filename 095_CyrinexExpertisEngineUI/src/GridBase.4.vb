@@ -358,8 +358,8 @@ Partial Public Class GridBase
                     'Buscamos entre los programas del usuario el que corresponde al formulario
                     Dim formFullName As String = f.GetType.FullName
                     ' A form that is not a FormBase is matched to the first user program whose
-                    ' ClassName equals the form's full type name.
-                    prog = CType(ExpertisApp.SessionDescriptor.UserPrograms, Hashtable).Values.OfType(Of Program)().FirstOrDefault(Function(p) p.ClassName = formFullName)
+                    ' FullName equals the form's full type name.
+                    prog = CType(ExpertisApp.SessionDescriptor.UserPrograms, Hashtable).Values.OfType(Of Program)().FirstOrDefault(Function(p) p.FullName = formFullName)
                 End If
             End If
             ' If no form or program is found, the result is Guid.Empty.

@@ -32,7 +32,7 @@ Partial Public Class GridBase
             If adsc.Key = key Then
                 ' The lookup is not opened when session security flags the entity
                 ' NotViewInList. Without a session descriptor, no restriction applies.
-                If Not ExpertisApp.SessionDescriptor Is Nothing AndAlso ExpertisApp.SessionDescriptor.Security.ContainsKey(adsc.EntityName) AndAlso (CType(ExpertisApp.SessionDescriptor.Security(adsc.EntityName), Cyrinex.Expertis.Engine.EntitySecurity).Restriction And Cyrinex.Expertis.Engine.Restriction.NotViewInList) <> 0 Then
+                If Not ExpertisApp.SessionDescriptor Is Nothing AndAlso ExpertisApp.SessionDescriptor.Security.ContainsKey(adsc.EntityName) AndAlso (CType(ExpertisApp.SessionDescriptor.Security(adsc.EntityName), Cyrinex.Expertis.Engine.EntitySecurity).Restriction And Cyrinex.Expertis.Engine.EntityRestriction.NotViewInList) <> 0 Then
                     Return
                 End If
 

@@ -101,7 +101,7 @@ Partial Public Class GridBase
                     If Not mLayout Is Nothing Then
                         For Each oLayout As GridLayout In mLayout.Layouts
                             Dim colLayout As New ColumnLayout(oCheckField.ColumnName)
-                            colLayout.AggregateFunction = AggregateFunction.None
+                            colLayout.AggregateFunction = Janus.Windows.GridEX.AggregateFunction.None
                             colLayout.Visible = True
                             colLayout.Position = colPosition
                             colLayout.Width = Columns(oCheckField.ColumnName).Width

@@ -936,12 +936,12 @@ Partial Public Class GridBase
     Public Delegate Sub AdvSearchNotInListEventHandler(ByVal sender As Object, ByVal e As AdvSearchNotInListEventArgs)
     Public Delegate Sub AdvSearchSelectionChangedEventHandler(ByVal sender As Object, ByVal e As GridAdvSearchSelectionChangedEventArgs)
     Public Delegate Sub AdvSearchSetPredefinedFilterEventHandler(ByVal sender As Object, ByVal e As GridAdvSearchFilterEventArgs)
-    Private Delegate Sub CheckFieldsAddedEventHandler()
+    Public Delegate Sub CheckFieldsAddedEventHandler()
     ''' <summary>
     ''' Because the argument is ByRef, a handler can replace the whole CheckFields object and not
     ''' just change its contents.
     ''' </summary>
-    Private Delegate Sub CheckFieldsAddingEventHandler(ByRef checkFields As CheckFields)
+    Public Delegate Sub CheckFieldsAddingEventHandler(ByRef checkFields As CheckFields)
 
     Private Structure ColDefault
         Public ColumnName As String

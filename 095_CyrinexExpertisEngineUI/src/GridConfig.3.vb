@@ -27,6 +27,9 @@ Partial Public Class GridConfig
 
 #Region " Private Properties "
 
+    ' ActiveCondition stands also in GridConfig.2.vb, whose setter first writes the edited
+    ' values back into the condition being left; that copy is the one built.
+#If False Then
     Private Property ActiveCondition() As GridEXFormatCondition
         Get
             Return Me.mActiveCondition
@@ -40,6 +43,7 @@ Partial Public Class GridConfig
             End If
         End Set
     End Property
+#End If
 
 #End Region
 

@@ -1,9 +1,9 @@
 Partial Class GridConfig
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents bttOk As System.Windows.Forms.Button
-    Friend WithEvents btnNew As System.Windows.Forms.Button
-    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents bttOk As Button
+    Friend WithEvents btnNew As Button
+    Friend WithEvents btnDelete As Button
     Friend WithEvents ExplorerBar2 As Janus.Windows.ExplorerBar.ExplorerBar
     Friend WithEvents ExplorerBarContainerControl1 As Janus.Windows.ExplorerBar.ExplorerBarContainerControl
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList

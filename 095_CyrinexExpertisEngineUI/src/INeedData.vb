@@ -9,6 +9,12 @@ Public Interface INeedData
     ReadOnly Property UpdatedData() As UpdatedData
     Property DataManager() As IDataManager
 
+    ''' <summary>
+    ''' Related data that the item needs for the given action; the data manager reads it for every
+    ''' action it prepares.
+    ''' </summary>
+    Default ReadOnly Property NeededData(ByVal action As DataProviderActions) As RelatedData
+
     Sub SetData(ByVal action As DataProviderActions, ByVal data As DataTable)
     Sub CancelData()
     Sub BusinessCalled()

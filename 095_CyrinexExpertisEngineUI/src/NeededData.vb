@@ -122,6 +122,12 @@ Public Class NeededData : Implements INeedData
         End Get
     End Property
 
+    Private ReadOnly Property INeedData_NeededData(ByVal action As DataProviderActions) As RelatedData Implements INeedData.NeededData
+        Get
+            Return NeededData(action)
+        End Get
+    End Property
+
     ''' <summary>
     ''' Returns Nothing once SetData has run with an action other than None while FirstTimeOnly is
     ''' set, or whenever Retrieve is False. Otherwise it returns the fetch description.

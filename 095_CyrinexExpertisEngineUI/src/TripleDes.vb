@@ -36,7 +36,7 @@ Public Class TripleDES
     End Function
 
     Private Function GetKey() As Byte()
-        Dim EnterpriseID() As Byte = Expertis.Engine.ExpertisApp.EnterpriseId.ToByteArray()
+        Dim EnterpriseID() As Byte = ExpertisApp.EnterpriseId.ToByteArray()
 
         Dim key(23) As Byte
         Array.Copy(EnterpriseID, key, 16)

@@ -37,7 +37,7 @@ Public Class UserSettings
 
 	Private Shared Sub CreateSection()
 		Try
-			Dim objConfig As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
+			Dim objConfig As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 			If objConfig.Sections(SectionName) Is Nothing Then
 				Dim section As UserSettings = New UserSettings()
 				section.SectionInformation.AllowExeDefinition = ConfigurationAllowExeDefinition.MachineToLocalUser
@@ -55,7 +55,7 @@ Public Class UserSettings
 	End Function
 
 	Public Shared Sub SetRememberMe(ByVal rememberMe As Boolean)
-		Dim objConfig As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
+		Dim objConfig As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 		Dim section As UserSettings = GetUserSettings(objConfig)
 		section.RememberMe = rememberMe
 		If Not section.ElementInformation.IsLocked And Not section.IsReadOnly() Then
@@ -68,7 +68,7 @@ Public Class UserSettings
 	End Function
 
 	Public Shared Sub SetUser(ByVal user As String)
-		Dim objConfig As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
+		Dim objConfig As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 		Dim section As UserSettings = GetUserSettings(objConfig)
 		section.User = user
 		If Not section.ElementInformation.IsLocked And Not section.IsReadOnly() Then
@@ -87,7 +87,7 @@ Public Class UserSettings
 
 	Public Shared Sub SetPassword(ByVal password As String)
 		Try
-			Dim objConfig As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
+			Dim objConfig As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 			Dim section As UserSettings = GetUserSettings(objConfig)
 			Dim td As New TripleDES
 			section.Password = td.Encrypt(password)
@@ -100,11 +100,11 @@ Public Class UserSettings
 	End Sub
 
 	Private Shared Function GetUserSettings() As UserSettings
-		Dim objConfig As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
+		Dim objConfig As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 		Return GetUserSettings(objConfig)
 	End Function
 
-	Private Shared Function GetUserSettings(ByVal config As Configuration) As UserSettings
+	Private Shared Function GetUserSettings(ByVal config As System.Configuration.Configuration) As UserSettings
 		Try
 			Dim section As UserSettings = CType(config.Sections(SectionName), UserSettings)
 			If section Is Nothing Then

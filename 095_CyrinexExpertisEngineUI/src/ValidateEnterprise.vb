@@ -19,7 +19,7 @@ Friend Class ValidateEnterprise
     End Sub
 
     Private Sub Splash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.lblHostName.Text = My.ExpertisApp.HostName
+        Me.lblHostName.Text = ExpertisApp.HostName
         Me.lblInfo.Text = "Para utilizar este servicio debe registrar su código de empresa. Si no posee este código consulte con su " _
             & "proveedor de servicios."
         Me.txtEnterpriseCode.Focus()

@@ -38,7 +38,7 @@ Partial Public Class CIMnto
         ' The designer also runs OnLoad, so data loading and command-bar translation happen only
         ' at run time.
         If Not Me.DesignMode Then
-            MyBase.BuildRetrieveDataInfo()
+            MyBase.BuildRetrieveDataInfo(DataProviderActions.Initialize)
             If Not RetrieveDataInfo Is Nothing AndAlso Not RetrieveDataInfo.RetrieveRelatedInfo Is Nothing Then
                 ' Entries to drop are gathered first, because removing them from
                 ' RetrieveRelatedInfo inside its own For Each would break the enumeration.

@@ -612,7 +612,7 @@ Public Class CIMntoBase
     End Property
 
     Public Event CheckedRecordsCountChanged(ByVal sender As Object, ByVal e As CheckedRecordsCountEventArgs) Implements ICICheck.CheckedRecordsCountChanged
-    Public Sub OnCheckedRecordsCountChanged(ByVal e As CheckedRecordsCountEventArgs)
+    Public Sub OnCheckedRecordsCountChanged(ByVal e As CheckedRecordsCountEventArgs) Implements ICICheck.OnCheckedRecordsCountChanged
         ' The sender is the primary object, not the form.
         RaiseEvent CheckedRecordsCountChanged(Me.mCIPrimaryObject, e)
     End Sub
@@ -678,7 +678,8 @@ Public Class CIMntoBase
     End Sub
 
     Public Event AddingColumnToDFilter(ByVal sender As Object, ByVal addingColumnToDFilter As AddingColumnToDFilter) Implements ICICheck.AddingColumnToDFilter
-    Public Sub OnAddingColumnToDFilter(ByVal e As AddingColumnToDFilter)
+    Public Sub OnAddingColumnToDFilter(ByVal e As AddingColumnToDFilter) Implements ICICheck.OnAddingColumnToDFilter
+        RaiseEvent AddingColumnToDFilter(Me.mCIPrimaryObject, e)
     End Sub
 
     Private Sub OnRecordChecked(ByVal e As CheckedEventArgs) Implements ICICheck.OnRecordChecked
@@ -807,7 +808,8 @@ Public Class CIMntoBase
         End Get
     End Property
 
-    Public Sub OnDataRowCountChanged(ByVal e As DataRowCountEventArgs)
+    Public Sub OnDataRowCountChanged(ByVal e As DataRowCountEventArgs) Implements ICICheck.OnDataRowCountChanged
+        RaiseEvent DataRowCountChanged(Me.mCIPrimaryObject, e)
     End Sub
 
 #End Region

@@ -239,7 +239,7 @@ Partial Public Class GridMnto
        ' The designer binds the grid to the form. That binding is cleared here before the first
        ' requery.
        Me.Grid.DataSource = Nothing
-       Me.RecordsState = Cyrinex.Expertis.Engine.RecordsState.NoSave
+       Me.RecordsState = RecordsState.Initialize
        GotoRecord(Cyrinex.Expertis.Engine.DataProviderActions.Requery)
        ' Runs after the requery so that the state change's command enabling is overridden by the
        ' restrictions.
@@ -303,19 +303,19 @@ Partial Public Class GridMnto
    End Sub
 
    Private Sub ApplySecurity()
-     ' ReadOnly disables commands as well as inserting. NoInsert and NoDelete are checked only
-     ' when ReadOnly is absent.
-     If CInt(Me.Restriction And Cyrinex.Expertis.Engine.ObjectRestrictions.ReadOnly) <> 0 Then
+     ' Denied update disables commands as well as inserting. Denied insert and delete are checked
+     ' only when update is allowed.
+     If CInt(Me.Restriction And Cyrinex.Expertis.Engine.EntityRestriction.DenyUpdate) <> 0 Then
        grid.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False
        [Search].Enabled = Janus.Windows.UI.InheritableBoolean.False
        Print.Enabled = Janus.Windows.UI.InheritableBoolean.False
        Requery.Enabled = Janus.Windows.UI.InheritableBoolean.False
        Export.Enabled = Janus.Windows.UI.InheritableBoolean.False
      Else
-       If CInt(Me.Restriction And Cyrinex.Expertis.Engine.ObjectRestrictions.NoInsert) <> 0 Then
+       If CInt(Me.Restriction And Cyrinex.Expertis.Engine.EntityRestriction.DenyInsert) <> 0 Then
          grid.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False
        End If
-       If CInt(Me.Restriction And Cyrinex.Expertis.Engine.ObjectRestrictions.NoDelete) <> 0 Then
+       If CInt(Me.Restriction And Cyrinex.Expertis.Engine.EntityRestriction.DenyDelete) <> 0 Then
          grid.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
        End If
      End If
@@ -389,7 +389,7 @@ Partial Public Class GridMnto
    ''' Cancels pending edits only when no OnRecordCanceling handler sets Cancel. The order matters:
    ''' first the form binding, the grid and the sub-forms drop their current edits, then
    ''' LastRetriveData.RejectChanges restores the rows, then the bindings are refreshed so controls
-   ''' show the restored values. Finally the state returns to Retrieve, which re-enables the
+   ''' show the restored values. Finally the state returns to Saved, which re-enables the
    ''' navigation commands.
    ''' </summary>
    Private Sub CancelEdit()
@@ -406,7 +406,7 @@ Partial Public Class GridMnto
        cmgr = CType(Me.BindingContext(Me), CurrencyManager)
        cmgr.Refresh()
        Me.ChildRefreshEdit(Me)
-       Me.RecordsState = Cyrinex.Expertis.Engine.RecordsState.Retrieve
+       Me.RecordsState = RecordsState.Saved
        Me.OnRecordCanceled(New EventArgs)
      End If
    End Sub
@@ -498,7 +498,7 @@ Partial Public Class GridMnto
      ' The Ok and Cancel commands are enabled only while editing or entering filter criteria, and
      ' navigation is disabled in those states.
      Select Case Me.RecordsState
-       Case Cyrinex.Expertis.Engine.RecordsState.NoSave
+       Case RecordsState.Initialize
          FindText.Enabled = Janus.Windows.UI.InheritableBoolean.True
          Find.Enabled = Janus.Windows.UI.InheritableBoolean.True
          [Search].Enabled = Janus.Windows.UI.InheritableBoolean.True
@@ -507,7 +507,7 @@ Partial Public Class GridMnto
          Ok.Enabled = Janus.Windows.UI.InheritableBoolean.False
          Cancel.Enabled = Janus.Windows.UI.InheritableBoolean.False
          ExecuteActions.Enabled = Janus.Windows.UI.InheritableBoolean.False
-       Case Cyrinex.Expertis.Engine.RecordsState.Retrieve
+       Case RecordsState.Saved
          FindText.Enabled = Janus.Windows.UI.InheritableBoolean.True
          Find.Enabled = Janus.Windows.UI.InheritableBoolean.True
          [Search].Enabled = Janus.Windows.UI.InheritableBoolean.True
@@ -517,7 +517,7 @@ Partial Public Class GridMnto
          Cancel.Enabled = Janus.Windows.UI.InheritableBoolean.False
          ExecuteActions.Enabled = Janus.Windows.UI.InheritableBoolean.True
 
-       Case Cyrinex.Expertis.Engine.RecordsState.AddNewOrModify, Cyrinex.Expertis.Engine.RecordsState.FilterCriteria
+       Case RecordsState.Modified, RecordsState.[New], RecordsState.Search
          FindText.Enabled = Janus.Windows.UI.InheritableBoolean.False
          Find.Enabled = Janus.Windows.UI.InheritableBoolean.False
          [Search].Enabled = Janus.Windows.UI.InheritableBoolean.False
@@ -611,7 +611,7 @@ Partial Public Class GridMnto
 
    Private Sub ExecuteAction(ByVal actInfo As ActionInfo)
      ' The action runs against the rows currently selected in the grid.
-     ExecuteAction(actInfo, grid.SelectedRows)
+     MyBase.ExecuteAction(actInfo, grid.SelectedRows)
    End Sub
 
    Public Overrides Sub AddSeparator()
@@ -730,11 +730,11 @@ Partial Public Class GridMnto
 
    End Sub
 
-   Public Overrides Property RecordsState() As Cyrinex.Expertis.Engine.RecordsState
+   Public Overrides Property RecordsState() As RecordsState
      Get
        Return MyBase.RecordsState
      End Get
-     Set(ByVal Value As Cyrinex.Expertis.Engine.RecordsState)
+     Set(ByVal Value As RecordsState)
        ' Every state change updates command availability.
        MyBase.RecordsState = Value
        Me.SetNavigationCommandsState()

@@ -53,7 +53,7 @@ Public Class LastUsedRecords
             'Ridimensiono la chiave primaria e la valorizzo
             ReDim Preserve _PrimaryKey(col.Ordinal)
             _PrimaryKey(col.Ordinal).Field = col.ColumnName
-            _PrimaryKey(col.Ordinal).FieldType = SystemTypeToFilterType(col.DataType)
+            _PrimaryKey(col.Ordinal).FieldType = Filter.SystemTypeToFilterType(col.DataType)
         Next
         'Nome del file xml
         _FormName = formName & ".xml"

@@ -265,6 +265,12 @@ Partial Public Class SubFormBase
 #End Region
 
 #Region "MUY IMPORTANTE!!!"
+    Private ReadOnly Property INeedData_NeededData(ByVal action As DataProviderActions) As RelatedData Implements INeedData.NeededData
+        Get
+            Return NeededData(action)
+        End Get
+    End Property
+
     ''' <summary>
     ''' Returns Nothing when validation fails, so callers must check the result before using it.
     ''' </summary>
@@ -305,7 +311,7 @@ Partial Public Class SubFormBase
         End Get
     End Property
 
-    Public Sub CancelData()
+    Public Sub CancelData() Implements INeedData.CancelData
 
     End Sub
 
@@ -374,7 +380,7 @@ Partial Public Class SubFormBase
     ''' parentLinkFields(i) is copied into linkFields(i), so linkFields needs at least as many
     ''' entries. Otherwise the child's __Exp_CF__ takes the parent's __Exp_PF__ Guid.
     ''' </summary>
-    Public Sub SetCurrentLink(ByVal parentLinkFields() As String, ByVal linkFields() As String, ByRef row As System.Data.DataRow)
+    Public Sub SetCurrentLink(ByVal parentLinkFields() As String, ByVal linkFields() As String, ByRef row As System.Data.DataRow) Implements INeedData.SetCurrentLink
         Dim ormRow As DataRow, parentID As Guid
         ormRow = Me.GetCurrentRow
         parentID = Me.GetCurrentID
@@ -436,7 +442,7 @@ Partial Public Class SubFormBase
         End Get
     End Property
 
-    Public Property ViewName() As String Implements INeedData.ViewName, ISecurity.ViewName
+    Public Property ViewName() As String Implements IProviderControl.ViewName
         Get
             ' Any failure while reading is swallowed and the getter returns Nothing.
             Try
@@ -449,7 +455,7 @@ Partial Public Class SubFormBase
         End Set
     End Property
 
-    Public Property EntityName() As String Implements INeedData.EntityName, ISecurity.EntityName
+    Public Property EntityName() As String Implements IProviderControl.EntityName
         Get
             ' Any failure while reading is swallowed and the getter returns Nothing.
             Try
@@ -462,7 +468,7 @@ Partial Public Class SubFormBase
         End Set
     End Property
 
-    Public Property PrimaryDataFields() As String Implements INeedData.PrimaryDataFields
+    Public Property PrimaryDataFields() As String Implements IProviderControl.PrimaryDataFields
         Get
             Return Me.m_PrimaryDataFields
         End Get
@@ -477,7 +483,7 @@ Partial Public Class SubFormBase
         End Set
     End Property
 
-    Public Property SecondaryDataFields() As String Implements INeedData.SecondaryDataFields
+    Public Property SecondaryDataFields() As String Implements IProviderControl.SecondaryDataFields
         Get
             Return m_SecondaryDataFields
         End Get
@@ -518,7 +524,7 @@ Partial Public Class SubFormBase
         Return CType(Me.BindingContext(Me).Current, Expertis.Engine.UI.BindingRow).mDRV
     End Function
 
-    Public Property FieldRestriction() As Cyrinex.Expertis.Engine.FieldRestriction Implements Cyrinex.Expertis.Engine.ISecurity.FieldRestriction
+    Public Property FieldRestriction() As Cyrinex.Expertis.Engine.FieldRestriction Implements IFieldSecurity.FieldRestriction
         Get
             Return Me._FieldRestriction
         End Get

@@ -109,7 +109,7 @@ Partial Public Class TranslationHelper
 
     Private Sub GetTextIDs(ByVal translatableTexts As List(Of TranslatableText))
 
-        Dim inListTexts As New InListFilterItem("Text")
+        Dim inListTexts As New InListFilterItem("Text", FilterType.String)
         Dim designTextsList(translatableTexts.Count - 1) As Object
         For index As Integer = 0 To translatableTexts.Count - 1
             designTextsList(index) = translatableTexts(index).DesignText
