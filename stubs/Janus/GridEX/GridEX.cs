@@ -38,6 +38,8 @@ namespace Janus.Windows.GridEX
         int editedRowIndex = -1;
         bool rowDirty;
         bool addingRow;
+        bool addedRowChanged;
+        bool applyingDefaults;
         bool firstChangeRaised;
         int lastRowIndex = -1;
 
@@ -48,6 +50,8 @@ namespace Janus.Windows.GridEX
             dgv.AutoGenerateColumns = false;
             dgv.VirtualMode = true;
             dgv.AllowUserToResizeRows = false;
+            // the new-record row is the grid's own (see BeginNewRecord), not the DataGridView's
+            dgv.AllowUserToAddRows = false;
             dgv.RowHeadersWidth = 24;
             dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect;
             dgv.MultiSelect = true;
@@ -63,6 +67,19 @@ namespace Janus.Windows.GridEX
             Controls.Add(groupByBox);
             rootTable = new GridEXTable(this);
             Wire();
+            bs.ListChanged += Bs_ListChanged;
+        }
+
+        /// <summary>A list that had no items to take fields from when bound (a form's own record list) gets its
+        /// columns when its data comes.</summary>
+        void Bs_ListChanged(object sender, ListChangedEventArgs e)
+        {
+            if (binding || dataSource == null || e.ListChangedType != ListChangedType.Reset) return;
+            if (rootTable.Columns.Count == 0 || !AnyColumnMatchesData())
+            {
+                AddColumnsFromData(false);
+                RebuildColumns();
+            }
         }
 
         // ================= properties kept or applied =================
@@ -221,6 +238,7 @@ namespace Janus.Windows.GridEX
             this.dataMember = dataMember ?? "";
             unbound.Clear();
             checkedItems.Clear();
+            appliedSort = null;
             binding = true;
             try
             {
@@ -231,7 +249,7 @@ namespace Janus.Windows.GridEX
                 else
                 {
                     bs.DataMember = "";
-                    bs.DataSource = dataSource;
+                    bs.DataSource = ItemList.Wrap(dataSource);
                     if (!string.IsNullOrEmpty(this.dataMember)) { try { bs.DataMember = this.dataMember; } catch (ArgumentException) { } }
                     if (!AnyColumnMatchesData()) AddColumnsFromData(false);
                     else UpdateColumnTypesFromData();
@@ -433,8 +451,7 @@ namespace Janus.Windows.GridEX
 
         void ApplyEditFlags()
         {
-            bool add = allowAddNew == InheritableBoolean.True && rootTable.AllowAddNew != InheritableBoolean.False && bs.AllowNew;
-            if (dgv.AllowUserToAddRows != add) { try { dgv.AllowUserToAddRows = add; } catch (InvalidOperationException) { } }
+            canAddNew = allowAddNew == InheritableBoolean.True && rootTable.AllowAddNew != InheritableBoolean.False && bs.AllowNew;
             dgv.AllowUserToDeleteRows = allowDelete == InheritableBoolean.True && rootTable.AllowDelete != InheritableBoolean.False;
             foreach (GridEXColumn c in rootTable.Columns)
                 if (c.dgvColumn != null && c.dgvColumn.DataGridView != null) c.dgvColumn.ReadOnly = c.ActAsSelector ? false : !IsColumnEditable(c);
@@ -453,6 +470,7 @@ namespace Janus.Windows.GridEX
 
         // ================= sort and filter =================
 
+        string appliedSort;
         void ApplySort()
         {
             if (dataSource == null || !bs.SupportsSorting) return;
@@ -460,8 +478,17 @@ namespace Janus.Windows.GridEX
             foreach (GridEXGroup g in rootTable.Groups) AddSortPart(parts, g.Column, g.SortOrder);
             foreach (GridEXSortKey k in rootTable.SortKeys) AddSortPart(parts, k.Column, k.SortOrder);
             string sort = string.Join(", ", parts.ToArray());
-            if (sort.Length == 0 && rootTable.SortKeys.Count == 0 && rootTable.Groups.Count == 0) return;
-            try { if (bs.Sort != sort) bs.Sort = sort; } catch (ArgumentException) { } catch (IndexOutOfRangeException) { }
+            // the data's own sort stays until the grid sorts; keys removed later remove the grid's sort
+            if (sort.Length == 0 && string.IsNullOrEmpty(appliedSort)) return;
+            try
+            {
+                // a DataView takes bracketed names; Mono's BindingSource doesn't
+                if (bs.List is DataView dv) { if (dv.Sort != sort) dv.Sort = sort; }
+                else if (sort.Length == 0) bs.RemoveSort();
+                else if (bs.Sort != sort.Replace("[", "").Replace("]", "")) bs.Sort = sort.Replace("[", "").Replace("]", "");
+                appliedSort = sort;
+            }
+            catch (ArgumentException) { } catch (IndexOutOfRangeException) { } catch (NotSupportedException) { }
             foreach (DataGridViewColumn dc in dgv.Columns) dc.HeaderCell.SortGlyphDirection = System.Windows.Forms.SortOrder.None;
             foreach (GridEXSortKey k in rootTable.SortKeys)
                 if (k.Column != null && k.Column.dgvColumn != null && k.Column.dgvColumn.DataGridView != null)
@@ -517,16 +544,53 @@ namespace Janus.Windows.GridEX
             return item is DataRowView drv && drv.IsNew;
         }
 
-        /// <summary>Position of the current row in the bound list; -1 when there is none.</summary>
+        /// <summary>Position of the current row in the bound list; -1 on the new-record row (also while a record
+        /// is being added there, until it's committed) and when there is no current row.</summary>
         public int Row
+        {
+            get
+            {
+                int i = CurrentIndex;
+                return IsNewRecordIndex(i) ? -1 : i;
+            }
+            set { MoveTo(value); }
+        }
+        /// <summary>Index of the current row among the DataGridView's rows (the new-record row included).</summary>
+        int CurrentIndex
         {
             get
             {
                 if (dgv.CurrentCell == null) return dataSource == null || bs.Count == 0 ? -1 : bs.Position;
                 return dgv.CurrentCell.RowIndex;
             }
-            set { MoveTo(value); }
         }
+        bool IsNewRecordIndex(int i)
+        {
+            if (i < 0) return false;
+            if (addingRow && i == editedRowIndex) return true;
+            return i < bs.Count && IsNewItem(bs[i]);
+        }
+        /// <summary>
+        /// The new-record row: a record added to the list (AddNew) when the grid goes to it, shown after the others.
+        /// It stays the new-record row (Row -1) until it's left or updated: then it's added (AddingRecord,
+        /// RecordAdded) if anything was set in it, else dropped. Returns its index; -1 when records can't be added.
+        /// </summary>
+        int BeginNewRecord()
+        {
+            if (addingRow && editedRowIndex >= 0 && editedRowIndex < bs.Count) return editedRowIndex;
+            if (!canAddNew || dataSource == null) return -1;
+            if (!EndPendingEdit(true)) return -1;
+            object item = bs.AddNew();
+            int i = bs.IndexOf(item);
+            if (i < 0) return -1;
+            addingRow = true; addedRowChanged = false; firstChangeRaised = false;
+            editedRowIndex = i;
+            var row = GetRow(i);
+            foreach (GridEXColumn c in rootTable.Columns)
+                if (c.DefaultValue != null && !string.IsNullOrEmpty(c.DataMember)) { updating++; applyingDefaults = true; try { SetItemValue(row, c, c.DefaultValue); } finally { updating--; applyingDefaults = false; } }
+            return i;
+        }
+        bool canAddNew;
         public int Col
         {
             get { return dgv.CurrentCell == null ? -1 : ColumnOfDgv(dgv.CurrentCell.ColumnIndex)?.Index ?? -1; }
@@ -547,8 +611,10 @@ namespace Janus.Windows.GridEX
         public GridEXRow CurrentRecord { get { return GetRow(); } }
         internal GridEXColumn ColumnOfDgv(int index) { return index < 0 || index >= dgv.Columns.Count ? null : dgv.Columns[index].Tag as GridEXColumn; }
 
+        /// <summary>Makes a row current; position -1 is the new-record row.</summary>
         public bool MoveTo(int position)
         {
+            if (position == -1) position = BeginNewRecord();
             if (position < 0 || position >= dgv.Rows.Count) return false;
             int col = dgv.CurrentCell != null ? dgv.CurrentCell.ColumnIndex : FirstVisibleColumn();
             if (col < 0) { bs.Position = Math.Min(position, bs.Count - 1); return true; }
@@ -558,39 +624,54 @@ namespace Janus.Windows.GridEX
         public bool MoveTo(GridEXRow row) { return row != null && MoveTo(row.Position); }
         public bool MoveFirst() { return MoveTo(0); }
         public bool MoveLast() { return MoveTo(RecordCount - 1); }
-        public bool MoveNext() { return MoveTo(Row + 1); }
-        public bool MovePrevious() { return MoveTo(Row - 1); }
+        public bool MoveNext() { int i = CurrentIndex + 1; return i > 0 && MoveTo(i); }
+        public bool MovePrevious() { int i = CurrentIndex - 1; return i >= 0 && MoveTo(i); }
         public void MoveToNewRecord()
         {
-            if (!dgv.AllowUserToAddRows) return;
             int col = FirstEditableColumn();
             if (col < 0) return;
-            dgv.CurrentCell = dgv.Rows[dgv.NewRowIndex].Cells[col];
+            int i = BeginNewRecord();
+            if (i < 0 || i >= dgv.Rows.Count) return;
+            dgv.CurrentCell = dgv.Rows[i].Cells[col];
             dgv.BeginEdit(true);
         }
         int FirstVisibleColumn()
         {
-            var c = dgv.Columns.GetFirstColumn(DataGridViewElementStates.Visible);
-            return c == null ? -1 : c.Index;
+            DataGridViewColumn first = null;
+            foreach (DataGridViewColumn c in dgv.Columns) if (c.Visible && (first == null || c.DisplayIndex < first.DisplayIndex)) first = c;
+            return first == null ? -1 : first.Index;
+        }
+        int LastVisibleColumn()
+        {
+            DataGridViewColumn last = null;
+            foreach (DataGridViewColumn c in dgv.Columns) if (c.Visible && (last == null || c.DisplayIndex > last.DisplayIndex)) last = c;
+            return last == null ? -1 : last.Index;
         }
         int FirstEditableColumn()
         {
-            var c = dgv.Columns.GetFirstColumn(DataGridViewElementStates.Visible, DataGridViewElementStates.ReadOnly);
-            return c == null ? FirstVisibleColumn() : c.Index;
+            DataGridViewColumn first = null;
+            foreach (DataGridViewColumn c in dgv.Columns) if (c.Visible && !c.ReadOnly && (first == null || c.DisplayIndex < first.DisplayIndex)) first = c;
+            return first == null ? FirstVisibleColumn() : first.Index;
         }
 
         /// <summary>The current row, or null when the grid has none.</summary>
         public GridEXRow GetRow()
         {
-            int r = Row;
+            int r = CurrentIndex;
             if (r < 0) return null;
             return GetRow(r);
         }
+        /// <summary>The row at a position; -1 is the new-record row.</summary>
         public GridEXRow GetRow(int position)
         {
-            if (dataSource == null || position < 0) return null;
-            if (dgv.AllowUserToAddRows && position == dgv.NewRowIndex && position >= bs.Count)
-                return new GridEXRow(this, null, position, RowType.NewRecord);
+            if (dataSource == null) return null;
+            if (position == -1)
+            {
+                // the record being added, else the empty new-record row (a value set in it starts the record)
+                if (addingRow && editedRowIndex >= 0 && editedRowIndex < bs.Count) position = editedRowIndex;
+                else return canAddNew ? new GridEXRow(this, null, -1, RowType.NewRecord) : null;
+            }
+            if (position < 0) return null;
             if (position >= bs.Count) return null;
             object item = bs[position];
             return new GridEXRow(this, item, position, IsNewItem(item) ? RowType.NewRecord : RowType.Record);
@@ -667,8 +748,11 @@ namespace Janus.Windows.GridEX
             if (col.ActAsSelector) { SetItemChecked(item, value is bool b && b, true); return; }
             if (item == null)
             {
-                if (row.RowType == RowType.NewRecord && dgv.AllowUserToAddRows && col.dgvColumn != null) { dgv.Rows[dgv.NewRowIndex].Cells[col.dgvColumn.Index].Value = value; }
-                return;
+                if (row.RowType != RowType.NewRecord) return;
+                int i = BeginNewRecord();
+                if (i < 0) return;
+                row = GetRow(i);
+                item = row.item;
             }
             if (!string.IsNullOrEmpty(col.DataMember))
             {
@@ -679,7 +763,7 @@ namespace Janus.Windows.GridEX
                     if (v == null && item is DataRowView) v = DBNull.Value;
                     if (item is DataRowView drv && v is string s && s.Length == 0 && pd.PropertyType != typeof(string)) v = DBNull.Value;
                     pd.SetValue(item, v == null ? null : DataHelper.ConvertTo(v, pd.PropertyType == typeof(object) ? null : pd.PropertyType));
-                    if (row.position == editedRowIndex || row.position == Row) MarkRowDirty(row.position);
+                    if (row.position == editedRowIndex || row.position == CurrentIndex) MarkRowDirty(row.position);
                     InvalidateRowOf(row.position);
                     return;
                 }
@@ -717,7 +801,7 @@ namespace Janus.Windows.GridEX
         }
         internal void CommitRowEdit(GridEXRow row)
         {
-            if (row.position == Row) { EndPendingEdit(true); return; }
+            if (row.position == CurrentIndex) { EndPendingEdit(true); return; }
             (row.item as IEditableObject)?.EndEdit();
         }
         /// <summary>Ends the cell edit and the row edit; returns false when an event handler cancelled.</summary>
@@ -728,7 +812,7 @@ namespace Janus.Windows.GridEX
             if (!raise) { bs.EndEdit(); return true; }
             if (rowDirty || addingRow)
             {
-                int r = editedRowIndex >= 0 ? editedRowIndex : Row;
+                int r = editedRowIndex >= 0 ? editedRowIndex : CurrentIndex;
                 if (!FinishRow(r)) return false;
             }
             bs.EndEdit();
@@ -749,9 +833,27 @@ namespace Janus.Windows.GridEX
             if (!(rowDirty || addingRow)) return true;
             var ce = new CancelEventArgs();
             bool wasAdding = addingRow;
+            object item = r >= 0 && r < bs.Count ? bs[r] : null;
+            if (wasAdding && !addedRowChanged)
+            {
+                // a new-record row left as it came: no record
+                addingRow = false; firstChangeRaised = false; editedRowIndex = -1;
+                if (item is DataRowView drv) { if (drv.IsNew) drv.CancelEdit(); }
+                else if (item != null) ((ICancelAddNew)bs).CancelNew(r);
+                return true;
+            }
             if (wasAdding) OnAddingRecord(ce); else OnUpdatingRecord(ce);
             if (ce.Cancel) return false;
             rowDirty = false; addingRow = false; firstChangeRaised = false; editedRowIndex = -1;
+            if (wasAdding && item != null)
+            {
+                // a DataView tells of the committed row as added once more: the grid's rows are kept as they are
+                bs.RaiseListChangedEvents = false;
+                try { (item as IEditableObject)?.EndEdit(); if (!(item is DataRowView)) ((ICancelAddNew)bs).EndNew(r); }
+                finally { bs.RaiseListChangedEvents = true; }
+                if (bs.Count != dgv.Rows.Count || !string.IsNullOrEmpty(appliedSort)) bs.ResetBindings(false);
+                else if (r < bs.Count) bs.ResetItem(r);
+            }
             bs.EndEdit();
             if (wasAdding) OnRecordAdded(EventArgs.Empty); else OnRecordUpdated(EventArgs.Empty);
             totals.Invalidate();
@@ -760,6 +862,8 @@ namespace Janus.Windows.GridEX
 
         void MarkRowDirty(int r)
         {
+            if (applyingDefaults) return;
+            if (addingRow) addedRowChanged = true;
             if (!rowDirty && !addingRow)
             {
                 editedRowIndex = r;
@@ -818,6 +922,7 @@ namespace Janus.Windows.GridEX
             var ce = new CancelEventArgs();
             object item = bs.AddNew();
             addingRow = true;
+            addedRowChanged = true;
             editedRowIndex = bs.IndexOf(item);
             MoveTo(editedRowIndex);
             return GetRow(editedRowIndex);
@@ -1067,6 +1172,8 @@ namespace Janus.Windows.GridEX
         public event EventHandler SortKeysChanged;
         public event EventHandler FilterModeChanged;
         public event EventHandler RowCheckStateChanged;
+        public event CancelEventHandler CurrentLayoutChanging;
+        public event EventHandler CurrentLayoutChanged;
 
         protected virtual void OnEditingCell(EditingCellEventArgs e) { EditingCell?.Invoke(this, e); }
         protected virtual void OnUpdatingCell(UpdatingCellEventArgs e) { UpdatingCell?.Invoke(this, e); }
@@ -1101,6 +1208,8 @@ namespace Janus.Windows.GridEX
         protected virtual void OnSortKeysChanged(EventArgs e) { SortKeysChanged?.Invoke(this, e); }
         protected virtual void OnFilterModeChanged(EventArgs e) { FilterModeChanged?.Invoke(this, e); }
         protected virtual void OnRowCheckStateChanged(EventArgs e) { RowCheckStateChanged?.Invoke(this, e); }
+        protected virtual void OnCurrentLayoutChanging(CancelEventArgs e) { CurrentLayoutChanging?.Invoke(this, e); }
+        protected virtual void OnCurrentLayoutChanged(EventArgs e) { CurrentLayoutChanged?.Invoke(this, e); }
 
         internal void RaiseColumnVisibleChanging(ColumnActionCancelEventArgs e) { OnColumnVisibleChanging(e); }
 
@@ -1285,6 +1394,7 @@ namespace Janus.Windows.GridEX
         void Dgv_UserAddedRow(object sender, DataGridViewRowEventArgs e)
         {
             addingRow = true;
+            addedRowChanged = false;
             editedRowIndex = e.Row.Index - 1 >= 0 ? e.Row.Index - 1 : 0;
             if (dgv.CurrentCell != null) editedRowIndex = dgv.CurrentCell.RowIndex;
             firstChangeRaised = false;
@@ -1292,8 +1402,20 @@ namespace Janus.Windows.GridEX
             if (row != null && row.item != null)
             {
                 foreach (GridEXColumn c in rootTable.Columns)
-                    if (c.DefaultValue != null && !string.IsNullOrEmpty(c.DataMember)) { updating++; try { SetItemValue(row, c, c.DefaultValue); } finally { updating--; } }
+                    if (c.DefaultValue != null && !string.IsNullOrEmpty(c.DataMember)) { updating++; applyingDefaults = true; try { SetItemValue(row, c, c.DefaultValue); } finally { updating--; applyingDefaults = false; } }
             }
+        }
+
+        /// <summary>
+        /// Called before the current cell moves: leaving a changed row ends its edit (UpdatingRecord/AddingRecord,
+        /// which may keep the user on it) before the list's position moves, which would commit it as it is.
+        /// </summary>
+        internal bool BeforeCurrentCellChange(int fromRow, int toRow)
+        {
+            if (binding || updating > 0 || fromRow < 0 || toRow == fromRow) return true;
+            if (dgv.IsCurrentCellInEditMode && !dgv.EndEdit()) return false;
+            if (!(rowDirty || addingRow) || fromRow != editedRowIndex) return true;
+            return FinishRow(fromRow);
         }
 
         void Dgv_RowValidating(object sender, DataGridViewCellCancelEventArgs e)
@@ -1511,6 +1633,24 @@ namespace Janus.Windows.GridEX
                         return SelectNextControlFrom(this, (keyData & Keys.Shift) == 0);
                 }
             }
+            // tab out of the last column of the new-record row adds the record, which stays current
+            if (k == Keys.Tab && (keyData & (Keys.Control | Keys.Alt | Keys.Shift)) == 0 && addingRow && dgv.CurrentCell != null
+                && dgv.CurrentCell.RowIndex == editedRowIndex && dgv.CurrentCell.ColumnIndex == LastVisibleColumn())
+            {
+                int r = editedRowIndex;
+                if (!EndPendingEdit(true) || addingRow) return true;
+                int col = FirstVisibleColumn();
+                if (r < dgv.Rows.Count && col >= 0) { try { dgv.CurrentCell = dgv.Rows[r].Cells[col]; } catch (InvalidOperationException) { } }
+                return true;
+            }
+            // down from the last record goes to the new-record row
+            if (k == Keys.Down && (keyData & (Keys.Control | Keys.Alt | Keys.Shift)) == 0 && canAddNew && !addingRow
+                && dgv.CurrentCell != null && dgv.CurrentCell.RowIndex == bs.Count - 1)
+            {
+                if (dgv.IsCurrentCellInEditMode && !dgv.EndEdit()) return true;
+                MoveTo(-1);
+                return true;
+            }
             if (k == Keys.F4 && dgv.CurrentCell != null)
             {
                 var c = ColumnOfDgv(dgv.CurrentCell.ColumnIndex);
@@ -1529,7 +1669,7 @@ namespace Janus.Windows.GridEX
         int dialogKeyDepth;
         protected override bool ProcessDialogKey(Keys keyData)
         {
-            if (dialogKeyDepth == 0 && dgv.ContainsFocus)
+            if (dialogKeyDepth == 0 && ContainsFocus)
             {
                 dialogKeyDepth++;
                 try { if (ProcessInnerDialogKey(keyData)) return true; }
@@ -1546,8 +1686,71 @@ namespace Janus.Windows.GridEX
 
         protected override void Dispose(bool disposing)
         {
-            if (disposing) bs.Dispose();
+            if (disposing) { try { dgv.DataSource = null; } catch (ArgumentException) { } bs.Dispose(); }
             base.Dispose(disposing);
+        }
+
+        /// <summary>
+        /// A list given to the grid as it is, for lists that a BindingSource can't read alone: an IBindingList with
+        /// untyped items and no ITypedList (a form that is its own record list), whose enumerator may be missing
+        /// while it holds no data. Items are read by index; fields come from the first item.
+        /// </summary>
+        internal class ItemList : IBindingList, ITypedList, ICancelAddNew
+        {
+            readonly IBindingList list;
+            ItemList(IBindingList list) { this.list = list; list.ListChanged += (s, e) => ListChanged?.Invoke(this, e); }
+            internal static object Wrap(object source)
+            {
+                var l = source as IBindingList;
+                if (l == null || source is ITypedList || source is IListSource) return source;
+                foreach (Type i in source.GetType().GetInterfaces())
+                    if (i.IsGenericType && i.GetGenericTypeDefinition() == typeof(IList<>)) return source;
+                return new ItemList(l);
+            }
+            public PropertyDescriptorCollection GetItemProperties(PropertyDescriptor[] listAccessors)
+            {
+                if (list.Count == 0) return new PropertyDescriptorCollection(new PropertyDescriptor[0]);
+                object first = list[0];
+                return first == null ? new PropertyDescriptorCollection(new PropertyDescriptor[0]) : TypeDescriptor.GetProperties(first);
+            }
+            public string GetListName(PropertyDescriptor[] listAccessors) { return ""; }
+            public IEnumerator GetEnumerator() { for (int i = 0; i < list.Count; i++) yield return list[i]; }
+            public object this[int index] { get { return list[index]; } set { list[index] = value; } }
+            public int Count { get { return list.Count; } }
+            public int IndexOf(object value)
+            {
+                try { return list.IndexOf(value); }
+                catch (NotSupportedException) { for (int i = 0; i < list.Count; i++) if (Equals(list[i], value)) return i; return -1; }
+            }
+            public bool Contains(object value) { return IndexOf(value) >= 0; }
+            public int Add(object value) { return list.Add(value); }
+            public void Insert(int index, object value) { list.Insert(index, value); }
+            public void Remove(object value) { list.Remove(value); }
+            public void RemoveAt(int index) { list.RemoveAt(index); }
+            public void Clear() { list.Clear(); }
+            public bool IsReadOnly { get { return list.IsReadOnly; } }
+            public bool IsFixedSize { get { return list.IsFixedSize; } }
+            public void CopyTo(Array array, int index) { for (int i = 0; i < list.Count; i++) array.SetValue(list[i], index + i); }
+            public bool IsSynchronized { get { return false; } }
+            public object SyncRoot { get { return this; } }
+            public object AddNew() { return list.AddNew(); }
+            public bool AllowNew { get { return list.AllowNew; } }
+            public bool AllowEdit { get { return list.AllowEdit; } }
+            public bool AllowRemove { get { return list.AllowRemove; } }
+            public bool SupportsChangeNotification { get { return list.SupportsChangeNotification; } }
+            public bool SupportsSearching { get { return list.SupportsSearching; } }
+            public bool SupportsSorting { get { return list.SupportsSorting; } }
+            public bool IsSorted { get { return list.SupportsSorting && list.IsSorted; } }
+            public PropertyDescriptor SortProperty { get { return list.SupportsSorting ? list.SortProperty : null; } }
+            public ListSortDirection SortDirection { get { return list.SupportsSorting ? list.SortDirection : ListSortDirection.Ascending; } }
+            public void ApplySort(PropertyDescriptor property, ListSortDirection direction) { list.ApplySort(property, direction); }
+            public void RemoveSort() { list.RemoveSort(); }
+            public void AddIndex(PropertyDescriptor property) { list.AddIndex(property); }
+            public void RemoveIndex(PropertyDescriptor property) { list.RemoveIndex(property); }
+            public int Find(PropertyDescriptor property, object key) { return list.Find(property, key); }
+            public void CancelNew(int itemIndex) { (list as ICancelAddNew)?.CancelNew(itemIndex); }
+            public void EndNew(int itemIndex) { (list as ICancelAddNew)?.EndNew(itemIndex); }
+            public event ListChangedEventHandler ListChanged;
         }
 
         /// <summary>The DataGridView that shows the grid; keys go first to the owning GridEX.</summary>
@@ -1556,6 +1759,11 @@ namespace Janus.Windows.GridEX
             readonly GridEX owner;
             public InnerGrid(GridEX owner) { this.owner = owner; DoubleBuffered = true; }
             protected override bool ProcessDialogKey(Keys keyData) { return owner.RouteDialogKey(keyData); }
+            protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
+            {
+                if (!owner.BeforeCurrentCellChange(CurrentCellAddress.Y, rowIndex)) return false;
+                return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
+            }
             internal bool BaseProcessDialogKey(Keys keyData) { return base.ProcessDialogKey(keyData); }
             protected override bool ProcessDataGridViewKey(KeyEventArgs e)
             {

@@ -206,10 +206,10 @@ namespace Janus.Windows.GridEX
                 if (visible == value) return;
                 if (table != null && table.GridEX != null)
                 {
+                    // raised before the change: handlers see the column's visibility as it still is
                     var e = new ColumnActionCancelEventArgs(this);
-                    visible = value;
                     table.GridEX.RaiseColumnVisibleChanging(e);
-                    if (e.Cancel) { visible = !value; return; }
+                    if (e.Cancel) return;
                 }
                 visible = value; Changed(false);
             }

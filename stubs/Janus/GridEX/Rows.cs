@@ -25,8 +25,9 @@ namespace Janus.Windows.GridEX
         public RowType RowType { get; private set; }
         /// <summary>The bound list item (a DataRowView for DataTable/DataView sources).</summary>
         public object DataRow { get { return item; } }
-        public int Position { get { return position; } }
-        public int RowIndex { get { return position; } }
+        /// <summary>Position in the grid; -1 for the new-record row.</summary>
+        public int Position { get { return RowType == RowType.NewRecord ? -1 : position; } }
+        public int RowIndex { get { return Position; } }
         public int Length { get { return Cells.Count; } }
         public GridEXFormatStyle RowStyle { get; set; }
         public GridEXCellCollection Cells { get { return cells ?? (cells = new GridEXCellCollection(this)); } }

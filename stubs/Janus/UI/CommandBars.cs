@@ -330,6 +330,7 @@ namespace Janus.Windows.UI.CommandBars
         public void AddRange(UICommandBar[] bs) { foreach (var b in bs) Add(b); }
         public void Remove(UICommandBar b) { List.Remove(b); }
         public bool Contains(UICommandBar b) { return List.Contains(b); }
+        public bool Contains(string key) { return this[key] != null; }
         protected override void OnInsertComplete(int index, object value)
         {
             var b = (UICommandBar)value;

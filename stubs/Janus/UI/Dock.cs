@@ -350,6 +350,9 @@ namespace Janus.Windows.UI.Dock
         public void AddDockPanelInfo(Guid id, Guid parentId, bool autoHide, int size, bool visible) { }
         public void AddFloatingPanelInfo(Guid id, PanelGroupStyle groupStyle, bool staticGroup, Point location, Size size, bool visible) { }
         public void AddFloatingPanelInfo(Guid id, Point location, Size size, bool visible) { }
+        /// <summary>Place of a panel inside its parent group while floating; the stand-in keeps panels docked.</summary>
+        public void AddFloatingPanelInfo(Guid id, Guid parentId, PanelGroupStyle groupStyle, bool staticGroup, int size, bool visible) { }
+        public void AddFloatingPanelInfo(Guid id, Guid parentId, int size, bool visible) { }
         public void EndPanelInfo() { foreach (UIPanelBase p in Panels) Apply(p); }
 
         void Apply(UIPanelBase p)
