@@ -1,13 +1,15 @@
 -- System procedures behind alerts (089 AdminData, 088 ApplicationService/Alerts) and
 -- asynchronous jobs (088 ApplicationService.GetJobInfo). Same conventions as 10_login.sql.
 
--- AdminData.InsertNewAlertMessage: one message for one recipient (a user name).
+-- AdminData.InsertNewAlertMessage: one message for one recipient (a user name), from the data
+-- database where the alert arose.
 CREATE OR REPLACE FUNCTION alertmsginsert(p_id uuid, p_recipient varchar, p_message varchar,
                                           p_alert uuid, p_record varchar, p_database uuid)
 RETURNS void
 LANGUAGE sql AS $$
-    INSERT INTO xalertmessage (idalertmessage, idusuario, message, idalert, senddate, checked, idrecord)
-    SELECT p_id, u.idusuario, p_message, p_alert, localtimestamp, false, p_record
+    INSERT INTO xalertmessage (idalertmessage, idusuario, message, idalert, senddate, checked, idrecord,
+                               idbasedatos)
+    SELECT p_id, u.idusuario, p_message, p_alert, localtimestamp, false, p_record, p_database
       FROM xuser u
      WHERE lower(u.cusuario) = lower(p_recipient)
 $$;

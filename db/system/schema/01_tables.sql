@@ -82,6 +82,9 @@ CREATE TABLE "xAlertMessage" (
     "SendDate" timestamp,
     "Checked" boolean,
     "IdRecord" varchar,
+    -- Not in the data object: the data database the message arose in (AlertMsgInsert receives
+    -- it), which viewAlertMessage shows.
+    "IDBaseDatos" uuid,
     PRIMARY KEY ("IdAlertMessage")
 );
 

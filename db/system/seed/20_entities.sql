@@ -11,3 +11,12 @@ INSERT INTO xentity (identidad, tabla, entidad, clase, ensamblado, sentenciasele
 VALUES ('7e000000-0000-0000-0000-000000000001', 'tbMaestroTipoArticulo', 'TipoArticulo',
         'Cyrinex.Expertis.Business.Negocio.TipoArticulo', 'Expertis.Business.Negocio', NULL, NULL, NULL,
         false, 'DescTipo', false, false, false);
+
+-- Its fields (xField: the dictionary the advanced search shows, GetEntityVisibleFields): the key
+-- IDTipo and the description DescTipo.
+INSERT INTO xfield (idcampo, idtabla, desccampo, orden, comentario, esalias, esclaveprimaria, obligatorio,
+                    advshidde, advsindynamicfilter)
+VALUES ('7f000000-0000-0000-0000-000000000001', '7a000000-0000-0000-0000-000000000001', 'IDTipo', 1,
+        'Tipo de artículo', false, true, true, false, true),
+       ('7f000000-0000-0000-0000-000000000002', '7a000000-0000-0000-0000-000000000001', 'DescTipo', 2,
+        'Descripción', false, false, false, false, false);
