@@ -10,7 +10,7 @@ Partial Public Class DocSearch
     ''' Translated once, when the control is built; Search appends the hit count to it, e.g.
     ''' "Resultados de la búsqueda (3)".
     ''' </summary>
-    Private GroupText As String = Engine.ExpertisApp.Traslate("Resultados de la búsqueda")
+    Private GroupText As String = ExpertisApp.Traslate("Resultados de la búsqueda")
 
     Public Sub New()
 
@@ -62,7 +62,7 @@ Partial Public Class DocSearch
     ''' </summary>
     Private Function GetPrograms() As Dictionary(Of Guid, Engine.Program)
         Dim lrslt As New Dictionary(Of Guid, Engine.Program)
-        GetPrograms(Engine.ExpertisApp.SessionDescriptor.UserMenu, lrslt)
+        GetPrograms(ExpertisApp.SessionDescriptor.UserMenu, lrslt)
         Return lrslt
     End Function
 
@@ -70,7 +70,7 @@ Partial Public Class DocSearch
         '1. Primero recorremos los programas de la menu actual
         For Each p As Engine.UserMenuProgram In userMenu.MenuPrograms
             If Not rslt.ContainsKey(p.ProgramID) Then
-                Dim lProgram As Engine.Program = Engine.ExpertisApp.SessionDescriptor.UserPrograms(p.ProgramID)
+                Dim lProgram As Engine.Program = ExpertisApp.SessionDescriptor.UserPrograms(p.ProgramID)
                 If Not lProgram.IsSeparator Then
                     rslt.Add(lProgram.ProgramID, lProgram)
                 End If
@@ -91,8 +91,8 @@ Partial Public Class DocSearch
     Private Sub AddItem(ByVal GroupName As String, ByVal p As Engine.Program, Optional ByVal CheckContains As Boolean = False)
         Dim i As New Janus.Windows.ExplorerBar.ExplorerBarItem(p.Caption)
         i.Key = p.ProgramID.ToString
-        If System.IO.File.Exists(Engine.ExpertisApp.DefaultImagePath & "\" & p.Icon) Then
-            Dim lIcon As New Icon(Engine.ExpertisApp.DefaultImagePath & "\" & p.Icon)
+        If System.IO.File.Exists(ExpertisApp.DefaultImagePath & "\" & p.Icon) Then
+            Dim lIcon As New Icon(ExpertisApp.DefaultImagePath & "\" & p.Icon)
             Dim smallIcon As Icon = New Icon(lIcon, 16, 16)
             i.Image = smallIcon.ToBitmap
         End If
@@ -115,7 +115,7 @@ Partial Public Class DocSearch
     End Function
 
     Private Sub ExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Janus.Windows.ExplorerBar.ItemEventArgs) Handles ExplorerBar1.ItemClick
-        Engine.ExpertisApp.OpenForm(e.Item.Tag, Nothing, Nothing)
+        ExpertisApp.OpenForm(e.Item.Tag, Nothing, Nothing)
     End Sub
 
     ''' <summary>
@@ -126,26 +126,26 @@ Partial Public Class DocSearch
     Public Sub LoadSpecialPrograms()
         'Cargamos los favoritos del usuario
         Try
-            Engine.ExpertisApp.ResetLastUsedPrograms()
-            If Engine.ExpertisApp.SessionDescriptor.UserSpecialPrograms Is Nothing Then Exit Sub
-            For Each sp As Engine.UserSpecialProgram In Engine.ExpertisApp.SessionDescriptor.UserSpecialPrograms
-                Dim p As Engine.Program = Engine.ExpertisApp.SessionDescriptor.UserPrograms.Item(sp.ProgramID)
+            ExpertisApp.ResetLastUsedPrograms()
+            If ExpertisApp.SessionDescriptor.UserSpecialPrograms Is Nothing Then Exit Sub
+            For Each sp As Engine.UserSpecialProgram In ExpertisApp.SessionDescriptor.UserSpecialPrograms
+                Dim p As Engine.Program = ExpertisApp.SessionDescriptor.UserPrograms.Item(sp.ProgramID)
                 If p Is Nothing Then Continue For
                 If sp.Favorite Then AddItem("grpFavorite", p)
                 If sp.LastUsed Then
                     AddItem("grpLastUsed", p)
-                    Engine.ExpertisApp.AddLastUsedProgram(p.ProgramID, False)
+                    ExpertisApp.AddLastUsedProgram(p.ProgramID, False)
                 End If
             Next
         Catch ex As Exception
-            Engine.ExpertisApp.GenerateMessage(ex.Message, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+            ExpertisApp.GenerateMessage(ex.Message, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
 
     Public Sub LoadLastUsedPrograms()
         Me.ExplorerBar1.Groups("grpLastUsed").Items.Clear()
-        For Each sp As Engine.UserSpecialProgram In Engine.ExpertisApp.GetLastUsedPrograms
-            Dim p As Engine.Program = Engine.ExpertisApp.SessionDescriptor.UserPrograms.Item(sp.ProgramID)
+        For Each sp As Engine.UserSpecialProgram In ExpertisApp.GetLastUsedPrograms
+            Dim p As Engine.Program = ExpertisApp.SessionDescriptor.UserPrograms.Item(sp.ProgramID)
             If p Is Nothing Then Continue For
             AddItem("grpLastUsed", p)
         Next
@@ -161,7 +161,7 @@ Partial Public Class DocSearch
     ''' the program twice.
     ''' </summary>
     Public Sub AddItemToFavorite(ByVal Program As Engine.Program)
-        Engine.ExpertisApp.AddToFavorite(Program.ProgramID)
+        ExpertisApp.AddToFavorite(Program.ProgramID)
         AddItem("grpFavorite", Program, True)
     End Sub
 
@@ -171,13 +171,13 @@ Partial Public Class DocSearch
     End Sub
 
     Public Sub RemoveItemFromFavorite(ByVal Item As Janus.Windows.ExplorerBar.ExplorerBarItem)
-        Engine.ExpertisApp.RemoveFromFavorite(DirectCast(Item.Tag, Engine.Program).ProgramID)
+        ExpertisApp.RemoveFromFavorite(DirectCast(Item.Tag, Engine.Program).ProgramID)
         Me.ExplorerBar1.Groups("grpFavorite").Items.Remove(Item)
     End Sub
 
     Private Sub eleOpenProgram_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) _
             Handles eleOpenProgram.Click
-        Engine.ExpertisApp.OpenForm(DirectCast(e.Command.Tag, Engine.Program), Nothing, Nothing)
+        ExpertisApp.OpenForm(DirectCast(e.Command.Tag, Engine.Program), Nothing, Nothing)
     End Sub
 
     ''' <summary>
@@ -189,9 +189,9 @@ Partial Public Class DocSearch
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Dim item As Janus.Windows.ExplorerBar.ExplorerBarItem = ExplorerBar1.GetItemAt(e.X, e.Y)
             If item IsNot Nothing Then
-                eleAddToFavorite.Text = Engine.ExpertisApp.Traslate("Añadir a Favoritos") & " (" & item.Text & ")" : eleAddToFavorite.Tag = item.Tag
-                eleOpenProgram.Text = Engine.ExpertisApp.Traslate("Ir a") & " " & item.Text : eleOpenProgram.Tag = item.Tag
-                eleRemoveFromFavorite.Text = Engine.ExpertisApp.Traslate("Eliminar ") & " " & item.Text : eleRemoveFromFavorite.Tag = item
+                eleAddToFavorite.Text = ExpertisApp.Traslate("Añadir a Favoritos") & " (" & item.Text & ")" : eleAddToFavorite.Tag = item.Tag
+                eleOpenProgram.Text = ExpertisApp.Traslate("Ir a") & " " & item.Text : eleOpenProgram.Tag = item.Tag
+                eleRemoveFromFavorite.Text = ExpertisApp.Traslate("Eliminar ") & " " & item.Text : eleRemoveFromFavorite.Tag = item
 
                 Select Case item.Group.Key
                     Case "grpFavorite"
@@ -246,10 +246,10 @@ Partial Public Class DocSearch
 
         Dim group As Janus.Windows.ExplorerBar.ExplorerBarGroup
         For Each group In Me.ExplorerBar1.Groups
-            group.Text = Engine.ExpertisApp.Traslate(group.Text)
+            group.Text = ExpertisApp.Traslate(group.Text)
         Next
 
-        Me.btnSearch.Text = Engine.ExpertisApp.Traslate(Me.btnSearch.Text)
+        Me.btnSearch.Text = ExpertisApp.Traslate(Me.btnSearch.Text)
     End Sub
 
 
@@ -266,9 +266,9 @@ Partial Public Class DocSearch
     Private Sub UpdateAlertGroupText()
         Dim lAlertText As String = "(" + Me.AlertManager1.AlertCount.ToString + ")"
         If Me.AlertManager1.NotCheckedCount > 0 Then
-            lAlertText = "(" + Me.AlertManager1.AlertCount.ToString + "/" + Me.AlertManager1.NotCheckedCount.ToString + Space(1) + Engine.ExpertisApp.Traslate("sin leer").ToLower + ")"
+            lAlertText = "(" + Me.AlertManager1.AlertCount.ToString + "/" + Me.AlertManager1.NotCheckedCount.ToString + Space(1) + ExpertisApp.Traslate("sin leer").ToLower + ")"
         End If
-        Me.ExplorerBar1.Groups("grpAlerts").Text = Engine.ExpertisApp.Traslate("Alertas") + Space(1) + lAlertText
+        Me.ExplorerBar1.Groups("grpAlerts").Text = ExpertisApp.Traslate("Alertas") + Space(1) + lAlertText
     End Sub
 
     Private Sub AlertManager1_AlertCountersChanged(ByVal sender As Object, ByVal e As AlertCountersChangedEventArgs) Handles AlertManager1.AlertCountersChanged

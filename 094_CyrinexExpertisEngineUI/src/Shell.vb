@@ -64,11 +64,11 @@ Public Class Shell
 
         ' When HostName is Nothing, the panel text keeps its designer value and only the icon
         ' changes.
-        If Cyrinex.Expertis.Engine.ExpertisApp.HostName Is Nothing Then
+        If ExpertisApp.HostName Is Nothing Then
             Me.UiStatusBar.Panels.Item("pnlHost").Icon = My.Resources.HostNoConnectedIcon
         Else
             Me.UiStatusBar.Panels.Item("pnlHost").Icon = My.Resources.HostIcon
-            Me.UiStatusBar.Panels.Item("pnlHost").Text = Cyrinex.Expertis.Engine.ExpertisApp.HostName
+            Me.UiStatusBar.Panels.Item("pnlHost").Text = ExpertisApp.HostName
         End If
 
         ' IsMdiContainer makes the form add an MdiClient to Controls. MDIControl stays Nothing
@@ -516,7 +516,7 @@ Public Class Shell
                 Return
             End Try
 
-            Cyrinex.Expertis.Engine.ExpertisApp.AddLastUsedProgram(intlProgramID, True)
+            ExpertisApp.AddLastUsedProgram(intlProgramID, True)
 
             Me.DocSearch1.LoadLastUsedPrograms()
         End If
