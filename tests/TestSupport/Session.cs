@@ -1,4 +1,5 @@
 using System;
+using System.Collections;
 using System.Data;
 using System.Globalization;
 using System.Runtime.Remoting.Messaging;
@@ -98,13 +99,64 @@ namespace Expertis.TestSupport
             return token;
         }
 
-        /// <summary>The session descriptor the Shell asks for right after Login.</summary>
+        /// <summary>
+        /// The session descriptor the Shell asks for right after Login. With UserMenus,
+        /// ApplicationService.GetSessionDescriptor reads the licence (its GetUserDatabases trims the
+        /// user's databases to the licence's enterprise count), so that part is built here from the
+        /// same calls it makes, with the user's databases as AdminData gives them (what a licence
+        /// without that feature leaves); the rest comes from GetSessionDescriptor itself.
+        /// </summary>
         public static SessionDescriptor GetDescriptor(SessionInfo sessionInfo)
         {
             // Through a local: Roslyn calls a method of a new object with "call", which Mono then
             // runs on the proxy itself, outside the context sink.
             ApplicationService service = new ApplicationService();
-            return service.GetSessionDescriptor(sessionInfo);
+            SessionDescriptor rest = service.GetSessionDescriptor(sessionInfo & ~SessionInfo.UserMenus);
+            if ((sessionInfo & SessionInfo.UserMenus) == 0)
+                return rest;
+
+            DataSet menus;
+            DataTable dataBases;
+            Hashtable entityProgram = new Hashtable();
+            string assemblyFolder;
+            Guid startupProgram = Guid.Empty;
+            bool viewContextMenu = false;
+            using (EnterCall())
+            {
+                TokenInfo token = AdminData.GetSessionInfo();
+                // A token with a counter keeps only the licence's counter programs: not here.
+                if (token.CounterId.HasValue)
+                    throw new NotSupportedException("Los programas de un contador vienen de la licencia.");
+                menus = AdminData.GetUserMenuPrograms(token.UserID);
+                dataBases = AdminData.GetUserDataBases();
+                foreach (DataRow row in ((DataTable)AdminData.Execute("GetEntityProgram", true)).Rows)
+                    entityProgram.Add(row["Entidad"], row["IdPrograma"]);
+                assemblyFolder = Global.ConvertPath(AdminData.GetAppConfig().AssemblyPath);
+                DataTable user = AdminData.GetData("xUser", new GuidFilterItem("IDUsuario", token.UserID), "IDPrograma, VerMenuContextualGrid");
+                if (user.Rows.Count > 0)
+                {
+                    if (!user.Rows[0].IsNull("IDPrograma"))
+                        startupProgram = (Guid)user.Rows[0]["IDPrograma"];
+                    viewContextMenu = (bool)user.Rows[0]["VerMenuContextualGrid"];
+                }
+            }
+
+            return new SessionDescriptor(menus.Tables[0], menus.Tables[2], menus.Tables[1], dataBases, rest.Enums, null, rest.Business,
+                                         rest.Security, entityProgram, rest.ConnectionInfo, assemblyFolder)
+            {
+                AllowChangePwd = rest.AllowChangePwd,
+                InitialProgramID = startupProgram,
+                LoginActionAssembly = rest.LoginActionAssembly,
+                LoginActionClass = rest.LoginActionClass,
+                ReportExecutionMode = rest.ReportExecutionMode,
+                SecurityMode = rest.SecurityMode,
+                SessionIdleTimeout = rest.SessionIdleTimeout,
+                UseReportService = rest.UseReportService,
+                ViewContextMenu = viewContextMenu,
+                ViewSmallMenuIcon = rest.ViewSmallMenuIcon,
+                UseFastData = rest.UseFastData,
+                FastDataPort = rest.FastDataPort
+            };
         }
 
         /// <summary>

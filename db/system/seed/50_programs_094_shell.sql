@@ -4,8 +4,10 @@
 -- the group's programs (094 Main.LoadAreas, from GetUserMenuPrograms); a menu left without programs
 -- is dropped (SessionDescriptor.BuildMenu), so an area shows only with a group and a program.
 --
--- The program is 209's grid maintenance form, which ExpertisApp.OpenForm -> CreateForm loads by
--- assembly file and full class name (Tipo 0, a Windows form). Later screens add their own files.
+-- The program is 209's interactive query form (CIMnto), which ExpertisApp.OpenForm -> CreateForm
+-- loads by assembly file and full class name (Tipo 0, a Windows form). 209's grid maintenance form
+-- (GridMnto) can't stand as a program of its own: its load asks the advanced search for its entity,
+-- which only a screen's designer sets. Later screens add their own files.
 
 INSERT INTO xmenuitem (menuitemid, menuitemdesc, basemenuitemid, type, image, designdescription)
 VALUES ('b0940000-0000-0000-0000-000000000001', 'Sistema', NULL, 1, NULL, 'Sistema'),
@@ -19,9 +21,9 @@ VALUES ('b0000000-0000-0000-0000-000000000001', 'b0940000-0000-0000-0000-0000000
         'b0000000-0000-0000-0000-000000000001', 0, false);
 
 INSERT INTO xprogram (idprograma, alias, caption, formcaption, imagen, tipo, assembly, class, url, domain)
-VALUES ('f0940000-0000-0000-0000-000000000001', 'GRIDMNTO', 'Mantenimiento en rejilla',
-        'Mantenimiento en rejilla', NULL, 0, 'Expertis.Engine.UI.CommonClasses.dll',
-        'Cyrinex.Expertis.Engine.UI.GridMnto', NULL, NULL);
+VALUES ('f0940000-0000-0000-0000-000000000001', 'CIMNTO', 'Consulta interactiva',
+        'Consulta interactiva', NULL, 0, 'Expertis.Engine.UI.CommonClasses.dll',
+        'Cyrinex.Expertis.Engine.UI.CIMnto', NULL, NULL);
 
 INSERT INTO xmenuitemprogram (menuitemid, mainmenuitemid, programid, "order", hide)
 VALUES ('b0940000-0000-0000-0000-000000000002', 'b0000000-0000-0000-0000-000000000001',
