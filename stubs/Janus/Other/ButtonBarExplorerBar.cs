@@ -46,7 +46,7 @@ namespace Janus.Windows.ButtonBar
     {
         internal ButtonBar owner;
         public ButtonBarGroup() { Items = new ButtonBarItemCollection(this); }
-        public ButtonBarGroup(string key) : this() { Key = key; }
+        public ButtonBarGroup(string text) : this() { Key = text; Text = text; }
         public string Key { get; set; }
         public string Text { get; set; }
         public object Tag { get; set; }

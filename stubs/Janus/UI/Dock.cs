@@ -271,10 +271,13 @@ namespace Janus.Windows.UI.Dock
             var visible = new List<UIPanelBase>();
             foreach (UIPanelBase p in Panels) if (!p.Closed) visible.Add(p);
             bool one = ShowsOneAtATime;
-            selector.Visible = one && (visible.Count > 1 || ShowSingleTab);
+            // The Outlook styles always show a button per panel, and the group's caption names the selected panel.
+            bool outlook = groupStyle == PanelGroupStyle.OutlookNavigator || groupStyle == PanelGroupStyle.OutlookNavigationPane;
+            selector.Visible = one && (visible.Count > 1 || ShowSingleTab || outlook);
             foreach (Control c in selector.Controls) { c.Width = Math.Max(selector.Width, Width - 2); c.Visible = c.Tag is UIPanelBase pb && !pb.Closed; }
             var sel = SelectedPanel;
             if (sel != null && sel.Closed && visible.Count > 0) sel = visible[0];
+            if (outlook && sel != null) caption.Text = sel.Text;
             int n = visible.Count;
             var area = body.ClientRectangle;
             for (int i = 0; i < n; i++)
