@@ -95,14 +95,20 @@ namespace Host.Tests
         {
             using (var socket = new Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp))
             {
-                socket.ReceiveTimeout = 5000;
+                socket.ReceiveTimeout = 3000;
                 var request = new byte[17];
                 IPAddress.Loopback.GetAddressBytes().CopyTo(request, 1);
-                socket.SendTo(request, new IPEndPoint(IPAddress.Loopback, host.Port));
 
                 var answer = new byte[17];
                 EndPoint from = new IPEndPoint(IPAddress.Any, 0);
-                int length = socket.ReceiveFrom(answer, ref from);
+                int length = 0;
+                // UDP may lose a datagram, and the listener may open a moment after the TCP port: ask up to three times.
+                for (int attempt = 1; length == 0; attempt++)
+                {
+                    socket.SendTo(request, new IPEndPoint(IPAddress.Loopback, host.Port));
+                    try { length = socket.ReceiveFrom(answer, ref from); }
+                    catch (SocketException) when (attempt < 3) { }
+                }
 
                 Assert.That(length, Is.EqualTo(17));
                 Assert.That(answer[0], Is.EqualTo(1));
