@@ -19,26 +19,26 @@ Public Module Datos
 
     ''' <summary>Inserts a row of an entity with the given column values.</summary>
     Public Sub Insertar(ByVal bo As BusinessHelper, ByVal ParamArray valores() As Object)
-        Dim dt As DataTable = bo.AddNew()
-        Dim dr As DataRow = dt.NewRow()
-        For i As Integer = 0 To valores.Length - 1 Step 2
-            dr(CStr(valores(i))) = valores(i + 1)
-        Next
-        dt.Rows.Add(dr)
-        bo.Update(dt)
+        bo.Update(NuevaFila(bo, valores))
     End Sub
 
     ''' <summary>Saves a new row of an entity the way a screen does (DataEngine.Update: validation, then the save).</summary>
     Public Sub Guardar(ByVal bo As BusinessHelper, ByVal ParamArray valores() As Object)
+        Dim dt As DataTable = NuevaFila(bo, valores)
+        Dim engine As New DataEngine
+        engine.Update(New UpdateData With {.EntityName = bo.Entity, .Data = dt, .CreateTransaction = True}, Nothing)
+    End Sub
+
+    ''' <summary>The entity's new-record table with one row of the given column/value pairs.</summary>
+    Private Function NuevaFila(ByVal bo As BusinessHelper, ByVal valores() As Object) As DataTable
         Dim dt As DataTable = bo.AddNew()
         Dim dr As DataRow = dt.NewRow()
         For i As Integer = 0 To valores.Length - 1 Step 2
             dr(CStr(valores(i))) = valores(i + 1)
         Next
         dt.Rows.Add(dr)
-        Dim engine As New DataEngine
-        engine.Update(New UpdateData With {.EntityName = bo.Entity, .Data = dt, .CreateTransaction = True}, Nothing)
-    End Sub
+        Return dt
+    End Function
 
     ''' <summary>Sets a parameter (tbParametro), adding its row when missing.</summary>
     Public Sub Parametro(ByVal id As String, ByVal valor As String)
