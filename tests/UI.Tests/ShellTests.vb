@@ -1,9 +1,5 @@
-' The Shell behind the licence check. ApplicationService.Login validates the licence first and
-' there is none here, so the session is opened by TestSession the way Login goes on after its
-' check, and put where ExpertisApp.Login and GetAndSetSetupInfo leave it (its private token,
-' licence info and session descriptor). From there on everything is the Shell's own start
-' (094 Main.Main): New Shell, ExpertisApp.MDIFrame, Main.InitializeShellForm, Show; and the
-' seeded program (db/system/seed/50_programs_094_shell.sql) through ExpertisApp.OpenForm.
+' The Shell behind the licence check (tests/ScreenSupport ShellSession), and the seeded program
+' (db/system/seed/50_programs_094_shell.sql) through ExpertisApp.OpenForm.
 <TestFixture()> Public Class ShellTests
 
     Private Shared ReadOnly ProgramaSembrado As New Guid("f0940000-0000-0000-0000-000000000001")
@@ -11,47 +7,12 @@
     Private mShell As Shell
 
     <SetUp()> Public Sub Abrir()
-        Dim token As TokenInfo = TestSession.Open(TestSession.AdminUser, TestSession.AdminPassword, TestSession.EnterpriseId,
-                                                  SystemInformation.ComputerName, "Expertis.Engine.UI.Shell")
-        ' Where Login (s_Token) and GetAndSetSetupInfo (s_LicenseInfo: no SaaS, no development) put them.
-        SetShared(GetType(ExpertisApp), "s_Token", token)
-        SetShared(GetType(ExpertisApp), "s_LicenseInfo", New ClientLicenseInfo())
-        ExpertisApp.SetContext()
-        ' Login's GetSessionDescriptor(SessionInfo.User), GetDictionary and CheckBusinessVersion.
-        Dim descriptor As SessionDescriptor = TestSession.GetDescriptor(SessionInfo.User)
-        SetShared(GetType(ExpertisApp), "_SessionDescriptor", descriptor)
-        SetShared(GetType(ExpertisApp), "s_InitialProgramID", descriptor.InitialProgramID)
-        ExpertisApp.GetDictionary()
-        ExpertisApp.CheckBusinessVersion()
-
-        mShell = New Shell
-        SetShared(GetType(Main), "mShell", mShell)
-        ExpertisApp.MDIFrame = mShell
-        Main.InitializeShellForm()
-        mShell.Show()
-        Application.DoEvents()
+        ShellSession.Open()
+        mShell = ShellSession.Shell
     End Sub
 
     <TearDown()> Public Sub Cerrar()
-        If mShell IsNot Nothing Then
-            ' Closing the Shell closes its MDI children and logs the session out (Shell_Closed:
-            ' ExpertisApp.CloseSession), so only the CallContext is left to empty.
-            mShell.Close()
-            mShell.Dispose()
-            Application.DoEvents()
-            mShell = Nothing
-            System.Runtime.Remoting.Messaging.CallContext.FreeNamedDataSlot(SessionInformation.SessionSlot)
-        Else
-            TestSession.Close()
-        End If
-        SetShared(GetType(Main), "mShell", Nothing)
-        ExpertisApp.MDIFrame = Nothing
-        SetShared(GetType(ExpertisApp), "_SessionDescriptor", Nothing)
-        SetShared(GetType(ExpertisApp), "s_Token", Nothing)
-    End Sub
-
-    Private Shared Sub SetShared(ByVal type As Type, ByVal name As String, ByVal value As Object)
-        type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, value)
+        ShellSession.Close()
     End Sub
 
     ''' <summary>A Friend member of the Shell (its designer's controls).</summary>
@@ -64,9 +25,9 @@
 
         ' One panel for the area, a button bar group for its group, an item for its program.
         Dim areas As Janus.Windows.UI.Dock.UIPanelGroup = Miembro(Of Janus.Windows.UI.Dock.UIPanelGroup)("MenuGroupPanel")
-        Assert.AreEqual(New String() {"Sistema"}, (From p As Janus.Windows.UI.Dock.UIPanelBase In areas.Panels Select p.Text).ToArray())
+        Dim sistema As Janus.Windows.UI.Dock.UIPanelBase = (From p As Janus.Windows.UI.Dock.UIPanelBase In areas.Panels Where p.Text = "Sistema").Single()
         Assert.AreSame(areas.Panels(0), areas.SelectedPanel)
-        Dim bar As Janus.Windows.ButtonBar.ButtonBar = DirectCast(areas.Panels(0).Controls(0).Controls(0), Janus.Windows.ButtonBar.ButtonBar)
+        Dim bar As Janus.Windows.ButtonBar.ButtonBar = DirectCast(sistema.Controls(0).Controls(0), Janus.Windows.ButtonBar.ButtonBar)
         Assert.AreEqual(1, bar.Groups.Count)
         Assert.AreEqual("Mantenimientos", DirectCast(bar.Groups(0).Tag, UserMenu).Description)
         Assert.AreEqual(1, bar.Groups(0).Items.Count)

@@ -1,0 +1,1 @@
+INSERT INTO tbmaestroseccion (idseccion, descseccion) VALUES ('PRD', 'Producción'), ('ADM', 'Administración');
