@@ -515,6 +515,21 @@ Partial Public Class CFControl
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
         BindEvents()
+        ' What the scale, the Add* methods and the painting use from the start: the two-entry
+        ' small-line array (count, spacing), empty row and action lists, the font and the colours
+        ' of texts, lapses and lines.
+        ReDim mSmallLine(1)
+        Rows = New Row() {}
+        mItemActions = New ItemAction() {}
+        mLapseActions = New LapseAction() {}
+        mRowActions = New RowAction() {}
+        mCalendarActions = New CalendarAction() {}
+        mFont = Me.Font
+        mStringColor = Me.ForeColor
+        mLapseColor = Color.LightGray
+        mDetailLinesColor = Cyrinex.Expertis.Engine.UI.Settings.FlatBorderColor
+        mRowBorderColor = Cyrinex.Expertis.Engine.UI.Settings.FlatBorderColor
+        mResizeLinesColor = Me.ForeColor
         ' The designer components must exist before this point, because the ViewTypeDate setter
         ' resizes and scrolls DetailPanel.
         ViewTypeDate = TypeDate.Mes

@@ -22,6 +22,18 @@ Partial Public Class CFControl
 #End Region
 
 #Region " CF Control Relation "
+    ''' <summary>
+    ''' Ends of the link drawn from one item to the next in its sequence, on the detail panel: the
+    ''' middle of the right edge of FromItem and the middle of the left edge of ToItem, each item
+    ''' placed in its visible row and level as DrawRectangle paints it.
+    ''' </summary>
+    Private Function GetItemsPoints(ByVal FromItem As Item, ByVal ToItem As Item) As Point()
+        Dim rectFrom As Rectangle = GetRectangle(RecalculateRowIndex(FromItem.GetRowIndex), FromItem, FromItem.Items.ItemsCollectionIndex)
+        Dim rectTo As Rectangle = GetRectangle(RecalculateRowIndex(ToItem.GetRowIndex), ToItem, ToItem.Items.ItemsCollectionIndex)
+
+        Return New Point() {New Point(rectFrom.X + rectFrom.Width, rectFrom.Y + rectFrom.Height \ 2), _
+                            New Point(rectTo.X, rectTo.Y + rectTo.Height \ 2)}
+    End Function
 #End Region
 
 #Region " Resize CF Control Relation "

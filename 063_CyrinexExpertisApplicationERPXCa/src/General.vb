@@ -141,6 +141,7 @@ Public Class ControlResizeHelper
         Dim width As Integer
         Dim height As Integer
         Dim size As Integer
+        Dim newFont As Font
         If Not (locs Is Nothing) Then
             lastCnt = locs.Length - 1
         End If
@@ -176,15 +177,21 @@ Public Class ControlResizeHelper
                     ' size. With a 400x300 container, size is 300: day labels get 15 pt, year
                     ' and month labels 12 pt, and other controls 6 pt.
                     If lControl.Name.StartsWith("lblDay") Then
-                        lControl.Font = New Font([font](idx).Name, CSng(size / 20), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                        newFont = New Font([font](idx).Name, CSng(size / 20), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
                     ElseIf lControl.Name.StartsWith("lblYear") Or lControl.Name.StartsWith("lblMonth") Then
-                        lControl.Font = New Font([font](idx).Name, CSng(size / 25), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                        newFont = New Font([font](idx).Name, CSng(size / 25), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
                     ElseIf lControl.Name.StartsWith("frmAttributes") Then
                         ' This size comes from the control's own new height, not from the
                         ' container.
-                        lControl.Font = New Font([font](idx).Name, CSng(lControl.Height / 40), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                        newFont = New Font([font](idx).Name, CSng(lControl.Height / 40), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
                     Else
-                        lControl.Font = New Font([font](idx).Name, CSng(size / 50), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                        newFont = New Font([font](idx).Name, CSng(size / 50), FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                    End If
+                    ' Only a different font is set. Mono invalidates a control on every Font set,
+                    ' and a month paints this layout from OnPaint, which its transparent day
+                    ' headers call back while painting, so an equal font set again repaints forever.
+                    If Not lControl.Font.Equals(newFont) Then
+                        lControl.Font = newFont
                     End If
 
                 Next
