@@ -19,6 +19,11 @@ namespace Cyrinex.Expertis.Engine.BE
     [SuppressMessage("StyleCop.CSharp.MaintainabilityRules", "SA1401:FieldsMustBePrivate", Justification = "Interoperabilidad con código VB")]
     public class DataEngine : ContextBoundObject
     {
+        // Its methods are virtual so that every call reaches the object through its proxy and
+        // context sink: a compiler calls a method of a new object ("New DataEngine().Filter(...)")
+        // with "call", which Mono runs on the proxy itself, outside the context, for a method
+        // that isn't virtual.
+
         /// <summary>
         /// Nombre de la entrada del DataSet en el cual se guardan los datos adicionales de la funcionalidad.
         /// </summary>
@@ -32,7 +37,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="goToData">Datos para la navegación</param>
         /// <param name="valueToFind">Valor a buscar</param>
         /// <returns>Lista de <see cref="DataTable"/></returns>
-        public DataTable[] RetrieveFormData(DataProviderActions action, RetrieveData retrieveDataObject, DataTable goToData, string valueToFind)
+        public virtual DataTable[] RetrieveFormData(DataProviderActions action, RetrieveData retrieveDataObject, DataTable goToData, string valueToFind)
         {
             DataTable primaryTableData = null;
             var moreData = new List<DataTable>();
@@ -196,7 +201,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="orderBy">Orden (deprecado)</param>
         /// <param name="withSchema">Devolver esquema</param>
         /// <returns>Datos solicitados</returns>
-        public DataTable RetrieveData(string viewName, string selectStatement = null, IFilter whereFilter = null, string orderBy = null, bool withSchema = false)
+        public virtual DataTable RetrieveData(string viewName, string selectStatement = null, IFilter whereFilter = null, string orderBy = null, bool withSchema = false)
         {
             return AdminData.GetData(viewName, whereFilter, selectStatement, orderBy, withSchema, false);
         }
@@ -211,7 +216,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="withSchema">Devolver esquema</param>
         /// <returns>Datos solicitados</returns>
         [Obsolete("Deberían usarse siempre filtros")]
-        public DataTable RetrieveData(string viewName, string selectStatement, string whereStatement, string orderByStatement = null, bool withSchema = false)
+        public virtual DataTable RetrieveData(string viewName, string selectStatement, string whereStatement, string orderByStatement = null, bool withSchema = false)
         {
             return AdminData.GetData(viewName, selectStatement, whereStatement, orderByStatement, withSchema, false);
         }
@@ -227,7 +232,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="system">Indica si es una llamada de sistema</param>
         /// <returns>DataTable con los datos solicitados</returns>
         [Obsolete("Deberían usarse siempre filtros")]
-        public DataTable Filter(string viewName, string selectStatement, string whereStatement, string orderBy = null, bool withSchema = false, bool system = false)
+        public virtual DataTable Filter(string viewName, string selectStatement, string whereStatement, string orderBy = null, bool withSchema = false, bool system = false)
         {
             return AdminData.GetData(viewName, selectStatement, whereStatement, orderBy, withSchema, system);
         }
@@ -242,7 +247,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="withSchema">Indica si incluye la estructura de la tabla</param>
         /// <param name="system">Indica si es una llamada de sistema</param>
         /// <returns>DataTable con los datos solicitados</returns>
-        public DataTable Filter(string viewName, IFilter dataFilter, string selectFields = null, string orderBy = null, bool withSchema = false, bool system = false)
+        public virtual DataTable Filter(string viewName, IFilter dataFilter, string selectFields = null, string orderBy = null, bool withSchema = false, bool system = false)
         {
             return AdminData.GetData(viewName, dataFilter, selectFields, orderBy, withSchema, system);
         }
@@ -253,7 +258,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="updateDataObject">Objeto con los datos de la actualización a realizar</param>
         /// <param name="retrieveDataObject">Objeto con los datos necesarios para mostrar los datos actualizados</param>
         /// <returns>Resultado de la actualización</returns>
-        public DataTable[] Update(UpdateData updateDataObject, RetrieveData retrieveDataObject)
+        public virtual DataTable[] Update(UpdateData updateDataObject, RetrieveData retrieveDataObject)
         {
             // The state of the first row is captured before saving, because the save accepts or
             // detaches the rows and changes that state.
@@ -530,7 +535,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="data">Object containing information about the change made</param>
         /// <param name="retrieveDataObject">Object containing information about which data to retrieve</param>
         /// <returns>A business data that include data solicitated by the functionality</returns>
-        public BusinessData BusinessCall(string entityName, BusinessCallData data, RetrieveData retrieveDataObject)
+        public virtual BusinessData BusinessCall(string entityName, BusinessCallData data, RetrieveData retrieveDataObject)
         {
             EntityInfo entity = AdminData.GetEntityInfo(entityName);
             BusinessHelper helper = BusinessHelper.CreateBusinessObject(entity);
@@ -607,7 +612,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// </summary>
         /// <param name="entityName">Nombre de la entidad</param>
         /// <returns>Una tabla con los campos de la clave primaria.</returns>
-        public DataTable GetPrimaryKey(string entityName)
+        public virtual DataTable GetPrimaryKey(string entityName)
         {
             return AdminData.GetPrimaryKeyTable(entityName);
         }
@@ -1446,7 +1451,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="allColumns">Indica si todas las columnas</param>
         /// <param name="viewName">Nombre de la vista</param>
         /// <returns>Datos pedidos</returns>
-        public DataTable GetAdvancedSearchResults(AdvancedSearchInfo advInfo, IFilter filterObject, bool allColumns, string viewName)
+        public virtual DataTable GetAdvancedSearchResults(AdvancedSearchInfo advInfo, IFilter filterObject, bool allColumns, string viewName)
         {
             string fieldsStatement = null;
             if (!allColumns)
@@ -1646,7 +1651,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="processType">Tipo de la tarea</param>
         /// <param name="data">Datos para la tarea</param>
         /// <returns>Lo que devuelva la tarea como resultado</returns>
-        public object RunProcess(Type processType, object data)
+        public virtual object RunProcess(Type processType, object data)
         {
             // The caption records which process this thread is running, set before the call.
             ThreadContext.Current.Caption = processType.FullName;
@@ -1660,7 +1665,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="entityType">Type of the entity</param>
         /// <param name="entityProcess">Process to execute</param>
         /// <param name="data">Datos para la tarea</param>
-        public void RunEntityProcess(Type entityType, EntityProcess entityProcess, object data)
+        public virtual void RunEntityProcess(Type entityType, EntityProcess entityProcess, object data)
         {
             ThreadContext.Current.Caption = entityType.FullName + "+" + entityProcess;
 
@@ -1674,7 +1679,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <param name="methodName">Method to execute</param>
         /// <param name="data">Task parameter</param>
         /// <returns>Returned object from the method</returns>
-        public object ExecuteTask(Type type, string methodName, object data)
+        public virtual object ExecuteTask(Type type, string methodName, object data)
         {
             ThreadContext.Current.Caption = type.FullName + "." + methodName;
 
@@ -1685,7 +1690,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// Guarda en la tabla ServerChecks los chequeos indicados o actualiza los chequeos en caso de que ya existan en la tabla
         /// </summary>
         /// <param name="checks">Tabla de chequeos</param>
-        public void SaveServerChecks(DataTable checks)
+        public virtual void SaveServerChecks(DataTable checks)
         {
             AdminData.SaveServerChecks(checks);
         }
@@ -1695,7 +1700,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// </summary>
         /// <param name="processId">ID del proceso al cual están asociadas los chequeos a borrar</param>
         /// <param name="type">Tipo de los chequeos a borrar</param>
-        public void DeleteServerChecks(Guid processId, FilterType type)
+        public virtual void DeleteServerChecks(Guid processId, FilterType type)
         {
             AdminData.DeleteServerChecks(processId, type);
         }
@@ -1704,7 +1709,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// Inserta los datos analizados de un fichero Excel en la tabla correspondiente.
         /// </summary>
         /// <param name="table">Tabla.</param>
-        public void InsertAssistantTable(DataTable table)
+        public virtual void InsertAssistantTable(DataTable table)
         {
             AdminData.InsertAssistantTable(table);
         }
@@ -1713,7 +1718,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// Elimina los registros de la tabla NET_INSERT_ASSISTANT para el identificador del proceso indicado.
         /// </summary>
         /// <param name="processGUID"> Id del proceso que planificó el insert.</param>
-        public void DeleteAssistantTable(Guid processGUID)
+        public virtual void DeleteAssistantTable(Guid processGUID)
         {
             AdminData.DeleteAssistantTable(processGUID);
         }
@@ -1721,7 +1726,7 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <summary>
         /// Mantiene viva la sesión
         /// </summary>
-        public void KeepSessionAlive()
+        public virtual void KeepSessionAlive()
         {
         }
 

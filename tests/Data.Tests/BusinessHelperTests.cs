@@ -50,6 +50,18 @@ namespace Data.Tests
         }
 
         [Test]
+        public void DataEngineCalledOnANewObjectReadsThroughItsContext()
+        {
+            var tipos = new TipoArticulo();
+            string code = NewCode();
+            Add(tipos, code, "Leído por DataEngine");
+
+            // The screens' one-line form: the call goes straight to a new object.
+            DataTable read = new DataEngine().Filter("tbMaestroTipoArticulo", new FilterItem("IDTipo", code));
+            Assert.AreEqual("Leído por DataEngine", read.Rows[0]["DescTipo"]);
+        }
+
+        [Test]
         public void UpdateOfAReadRowChangesIt()
         {
             var tipos = new TipoArticulo();
