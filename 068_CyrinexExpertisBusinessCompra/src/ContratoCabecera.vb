@@ -119,7 +119,7 @@ Public Class ContratoCabecera
         End If
 
         Dim linea As New ContratoLinea()
-        Dim dt As DataTable = linea.Filter(New NumberFilterItem("IDContrato", data("IDContrato")))
+        Dim dt As DataTable = linea.Filter(New FilterItem("IDContrato", data("IDContrato")))
         ' With no contract lines there is nothing to recalculate.
         If IsNothing(dt) OrElse dt.Rows.Count = 0 Then
 

@@ -5,7 +5,7 @@ Option Compare Text
 ''' is built new from a SolCabCompra, from an update package, or loaded by primary key.
 ''' </summary>
 Public Class DocumentoSolicitud
-    Inherits General.Document
+    Inherits Business.General.Document
     Public Cabecera As Compra.SolCabCompra
 
     Public Function EntidadCabecera() As String

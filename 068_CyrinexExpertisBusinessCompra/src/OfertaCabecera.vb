@@ -128,6 +128,11 @@ Public Class OfertaCabecera
         Solicitud = 1
         Obras = 2
         Mantenimiento = 3
+        ' The offer processes also name a manual offer NoEspecificado and one of site works
+        ' ObraDia; an offer copied from other offers is OfertaCompras.
+        NoEspecificado = Manual
+        ObraDia = Obras
+        OfertaCompras = 4
     End Enum
 
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Process)

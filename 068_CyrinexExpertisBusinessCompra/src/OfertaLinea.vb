@@ -221,7 +221,7 @@ Public Class OfertaLinea
 
             Cache = services.GetService(Of Business.General.EntityInfoCache(Of Negocio.ArticuloProveedorInfo))()
 
-            Articulo = Cache.GetEntity(data.Context("IDArticulo"), data.Value)
+            Articulo = Cache.GetEntity(data.Value, data.Context("IDArticulo"))
             If Not Articulo Is Nothing Then
                 ' The article-supplier purchase unit wins when it is not empty; otherwise the
                 ' context's unit is used.

@@ -10,7 +10,7 @@ Imports Cyrinex.Expertis.Engine.BE
 
 <Assembly: CLSCompliant(True)> 
 
-Public Class ProcesoOfertaCompra
+Partial Public Class ProcesoOfertaCompra
 
 #Region " Documentos "
 
@@ -102,7 +102,7 @@ Public Class ProcesoOfertaCompra
     ''' </summary>
     <Task()> Public Shared Sub TratarEstadoOferta(ByVal Doc As DocumentoOferta, ByVal services As ServiceProvider)
         If Not IsNumeric(Doc.HeaderRow("Estado")) Then
-            Doc.HeaderRow("IDEstado") = enumOfertaCabecera.Pendiente
+            Doc.HeaderRow("Estado") = enumOfertaCabecera.Pendiente
             Doc.HeaderRow("FechaEstado") = Date.Today
         ElseIf Doc.HeaderRow("Estado") <> enumOfertaCabecera.Rechazada Then
             'Comprobamos si alguna línea adjudicada

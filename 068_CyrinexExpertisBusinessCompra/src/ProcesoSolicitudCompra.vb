@@ -178,7 +178,7 @@ End Function
             End If
         End If
         If Length(Doc.HeaderRow("IDContador")) > 0 Then
-            Doc.HeaderRow("IDSolicitud") = ProcessServer.ExecuteTask(Of String, String)(AddressOf General.Contador.CounterValueID, CType(Doc.HeaderRow("IDContador"), String), services)
+            Doc.HeaderRow("IDSolicitud") = ProcessServer.ExecuteTask(Of String, String)(AddressOf Business.General.Contador.CounterValueID, CType(Doc.HeaderRow("IDContador"), String), services)
         Else
             ApplicationService.GenerateError("No se ha configurado un contador predeterminado para la Solicitud.")
         End If
@@ -190,11 +190,11 @@ End Sub
 ''' SolicitudCompraCabecera.
 ''' </summary>
 <Task()> Public Shared Sub AsignarContadorPredeterminado(ByVal data As DataRow, ByVal services As ServiceProvider)
-    Dim oDatos As New General.Contador.DatosDefaultCounterValue
+    Dim oDatos As New Business.General.Contador.DatosDefaultCounterValue
     oDatos.row = data
     oDatos.EntityName = GetType(SolicitudCompraCabecera).Name
     oDatos.FieldName = "IDSolicitud"
-    ProcessServer.ExecuteTask(Of General.Contador.DatosDefaultCounterValue)(AddressOf General.Contador.LoadDefaultCounterValue, oDatos, services)
+    ProcessServer.ExecuteTask(Of Business.General.Contador.DatosDefaultCounterValue)(AddressOf Business.General.Contador.LoadDefaultCounterValue, oDatos, services)
 End Sub
 
 ''' <summary>

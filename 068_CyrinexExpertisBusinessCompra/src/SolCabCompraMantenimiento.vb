@@ -267,7 +267,7 @@ Public Class DataPrcCrearSolicitudCompraPlanif
         Me.IDContador = IDContador
         Me.IDOperario = IDOperario
         Me.IDCentroGestion = IDCentroGestion
-        Me.Tipo = BusinessEnum.enumOrigenSolicitudCompra.Planificacion
+        Me.Tipo = enumOrigenSolicitudCompra.Planificacion
     End Sub
 End Class
 

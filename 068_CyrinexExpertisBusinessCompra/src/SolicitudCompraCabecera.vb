@@ -186,14 +186,14 @@ Public Class SolicitudCompraCabecera
 
     <Task()> Public Shared Sub CambioObra(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         Dim dt As DataTable
-        Dim hdrObra As ObraCabecera
+        Dim hdrObra As BusinessHelper
 
         ' A task belongs to a project, so any project change, including clearing it, drops the
         ' task before the new project is checked.
         data.Current("IDTrabajo") = System.DBNull.Value
 
         If Length(data.Value) > 0 Then
-            hdrObra = New ObraCabecera()
+            hdrObra = BusinessHelper.CreateBusinessObject("ObraCabecera")
             dt = hdrObra.SelOnPrimaryKey(data.Value)
             If IsNothing(dt) OrElse dt.Rows.Count = 0 Then ApplicationService.GenerateError("La Obra introducida no existe.")
         End If
@@ -201,10 +201,10 @@ Public Class SolicitudCompraCabecera
 
     <Task()> Public Shared Sub CambioTrabajo(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         Dim dt As DataTable
-        Dim hdrObraTrabajo As ObraTrabajo
+        Dim hdrObraTrabajo As BusinessHelper
 
         If Length(data.Value) > 0 Then
-            hdrObraTrabajo = New ObraTrabajo()
+            hdrObraTrabajo = BusinessHelper.CreateBusinessObject("ObraTrabajo")
             dt = hdrObraTrabajo.SelOnPrimaryKey(data.Value)
             If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
                 ' Choosing a task sets its project, keeping the task and project consistent on

@@ -6,4 +6,9 @@ Public Enum enumOrigenSolicitudCompra
     ObraMaterial
     ObraTrabajo
     Planificacion
+    ' The request process also names maintenance work orders OT and site works Proyecto
+    ' (material) or Presupuesto (work).
+    OT = Mantenimiento
+    Proyecto = ObraMaterial
+    Presupuesto = ObraTrabajo
 End Enum

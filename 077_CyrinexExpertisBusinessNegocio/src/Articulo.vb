@@ -96,7 +96,7 @@ Public Class Articulo
 End Class
 
 ''' <summary>An article as the rules read it (tbMaestroArticulo row).</summary>
-<Serializable()> Public Class ArticuloInfo
+<Serializable()> Partial Public Class ArticuloInfo
     Inherits ClassEntityInfo
 
     Public IDArticulo As String

@@ -3,7 +3,7 @@
 ''' exist yet; a blocked customer (Bloqueado) or a blocked article for a customer
 ''' (tbArticuloCliente.Bloqueado) stops sales.
 ''' </summary>
-Public Class Cliente
+Partial Public Class Cliente
     Inherits BusinessHelper
 
     Private Const cnEntidad As String = "tbMaestroCliente"
@@ -71,7 +71,7 @@ Public Class Cliente
 End Class
 
 ''' <summary>A customer as the rules read it (tbMaestroCliente row).</summary>
-<Serializable()> Public Class ClienteInfo
+<Serializable()> Partial Public Class ClienteInfo
     Inherits ClassEntityInfo
 
     Public IDCliente As String
@@ -112,7 +112,7 @@ End Class
 ''' Supplier master (tbMaestroProveedor). A new supplier needs a code and a name and its code must
 ''' not exist yet.
 ''' </summary>
-Public Class Proveedor
+Partial Public Class Proveedor
     Inherits BusinessHelper
 
     Private Const cnEntidad As String = "tbMaestroProveedor"
@@ -138,7 +138,7 @@ Public Class Proveedor
 End Class
 
 ''' <summary>A supplier as the rules read it (tbMaestroProveedor row).</summary>
-<Serializable()> Public Class ProveedorInfo
+<Serializable()> Partial Public Class ProveedorInfo
     Inherits ClassEntityInfo
 
     Public IDProveedor As String

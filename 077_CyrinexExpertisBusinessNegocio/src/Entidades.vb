@@ -81,7 +81,7 @@ Partial Public Class UdMedida
     End Sub
 End Class
 
-Public Class TipoIva
+Partial Public Class TipoIva
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbMaestroTipoIva"
     Public Sub New()
@@ -281,7 +281,7 @@ Public Class AlbaranCompraLote
     End Sub
 End Class
 
-Public Class FacturaVentaCabecera
+Partial Public Class FacturaVentaCabecera
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbFacturaVentaCabecera"
     Public Sub New()
@@ -321,7 +321,7 @@ Public Class FacturaVentaAnalitica
     End Sub
 End Class
 
-Public Class FacturaCompraCabecera
+Partial Public Class FacturaCompraCabecera
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbFacturaCompraCabecera"
     Public Sub New()

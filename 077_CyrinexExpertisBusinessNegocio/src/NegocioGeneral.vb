@@ -1,7 +1,7 @@
 Option Compare Text
 
 ''' <summary>An amount (or the amounts of a row) in a currency with its rates to the currencies A and B.</summary>
-<Serializable()> Public Class ValoresAyB
+<Serializable()> Partial Public Class ValoresAyB
     Public Importe As Double
     Public Row As IPropertyAccessor
     Public IDMoneda As String
@@ -62,7 +62,7 @@ End Class
 ''' two currencies: a value times the currency's CambioA gives it in A, times CambioB in B), the
 ''' change of a document's currency and the rounding of amounts to the decimals of their currency.
 ''' </summary>
-Public Class NegocioGeneral
+Partial Public Class NegocioGeneral
 
     ''' <summary>
     ''' The money fields that carry A and B values (field, fieldA, fieldB). Prices round to the

@@ -74,6 +74,11 @@ Public Enum EstadoStock
     Actualizado
     Erroneo
     NoGestionadoStock
+    ''' <summary>The accounting of permanent inventory calls an updated movement Actual.</summary>
+    Actual = Actualizado
+    ''' <summary>The maintenance lines' names: a line whose movement was made, and a failed one.</summary>
+    ConMovimiento = Actualizado
+    [Error] = Erroneo
 End Enum
 
 ''' <summary>A stock movement asked of a warehouse by a document line, and how it ended.</summary>
@@ -84,6 +89,8 @@ End Enum
     Public IDLineaOrigen As Integer
     Public Estado As EstadoStock
     Public Detalle As String
+    ''' <summary>The stock history line (tbHistoricoMovimiento) the movement wrote, which its posting follows.</summary>
+    Public IDLineaMovimiento As Integer
 End Class
 
 ''' <summary>The delivery note parameters a run reads again and again, read once (a service of the run).</summary>

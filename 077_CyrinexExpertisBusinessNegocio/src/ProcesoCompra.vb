@@ -71,11 +71,10 @@ Public Class ProcesoCompra
         Return t
     End Function
 
-    ''' <summary>The rules of a purchase line: article, quantity and supplier reprice it.</summary>
+    ''' <summary>The rules of a purchase line: article and quantity reprice it (the line adds its own supplier rule).</summary>
     <Task()> Public Shared Function DetailBusinessRulesLin(ByVal data As BusinessRules, ByVal services As ServiceProvider) As BusinessRules
         data("IDArticulo") = AddressOf CambioArticulo
         data("Cantidad") = AddressOf CambioCantidad
-        data("IDProveedor") = AddressOf AplicarTarifaCompra
         Return data
     End Function
 

@@ -2,7 +2,7 @@
 ''' Stock processes. Holds the data their tasks take; the valuation at a date of every article and
 ''' warehouse is composed by ActualizacionPrecio.CalculoStockAValorar from this data.
 ''' </summary>
-Public Class ProcesoStocks
+Partial Public Class ProcesoStocks
 
     ''' <summary>Valuation of the stock at a date: the date, the unit to value in and the rows' filter.</summary>
     <Serializable()> Public Class DataCalculoValoracionEnFechaAlmacen

@@ -253,6 +253,16 @@ namespace Cyrinex.Expertis.Engine.BE
         }
 
         /// <summary>
+        /// Every row of a view (Filter(viewName) without predicates).
+        /// </summary>
+        /// <param name="viewName">Nombre de la vista</param>
+        /// <returns>DataTable con los datos solicitados</returns>
+        public virtual DataTable Filter(string viewName)
+        {
+            return AdminData.GetData(viewName, (IFilter)null);
+        }
+
+        /// <summary>
         /// Actualiza los datos en su tabla origen.
         /// </summary>
         /// <param name="updateDataObject">Objeto con los datos de la actualización a realizar</param>
@@ -436,7 +446,10 @@ namespace Cyrinex.Expertis.Engine.BE
                 else
                 {
                     dtReason = updateDataObject.Data;
-                    UpdateAddedAndModifiedRows(package, businessObjects[updateDataObject.EntityName], null, null, context.Services);
+                    // Without data of its own (only its grids changed) the form's entity has no
+                    // business object here and nothing of its own to save.
+                    if (updateDataObject.Data != null)
+                        UpdateAddedAndModifiedRows(package, businessObjects[updateDataObject.EntityName], null, null, context.Services);
                 }
 
                 LogEntityAccessFromUpdate(updateDataObject, dtReason, rowState);

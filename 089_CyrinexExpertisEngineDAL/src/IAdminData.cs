@@ -16,7 +16,9 @@ namespace Cyrinex.Expertis.Engine.DAL
         // Other names the data providers use for the same modes (the reader mode gives a table).
         NonQuery = ExecuteNonQuery,
         DataTable = ExecuteReader,
-        XmlReader = ExecuteXmlReader
+        XmlReader = ExecuteXmlReader,
+        FillDataTable = ExecuteReader,
+        Execute = ExecuteNonQuery
     }
     /// <summary>
     /// Database access contract. The Sys variants run against the system database; the others run

@@ -26,7 +26,10 @@ namespace Cyrinex.Expertis.Engine
         Requery = Refresh, UpdateData = Update,
         // ... no action at all, and the first load of a form's data.
         None = -1,
-        Initialize = 10, Load = Initialize
+        Initialize = 10, Load = Initialize,
+        // A given record loaded again (Reload), the data under the current filter (FilterActual),
+        // and an action not known (Unknown).
+        Reload = GoRecord, FilterActual = All, Unknown = None
 			}
 			#endregion
 }

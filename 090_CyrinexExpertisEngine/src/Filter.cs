@@ -204,8 +204,15 @@ namespace Cyrinex.Expertis.Engine
         /// Los valores DateTime se envían sin formato, agregando el filtro mediante un
         /// FilterItem.
         /// </remarks>
-		public virtual void Add(string fieldName, FilterOperator @operator, object value, FilterType dataType)
+		// The operator may be left out by the callers (Add(field, , value, type)): Equal.
+		public virtual void Add(string fieldName, [System.Runtime.InteropServices.Optional, System.Runtime.InteropServices.DefaultParameterValue(FilterOperator.Equal)] FilterOperator @operator, object value, FilterType dataType)
 		{
+			if (dataType == FilterType.Automatic)
+			{
+				// The type comes from the value, a null value included.
+				this.Add(fieldName, @operator, value);
+				return;
+			}
 			//Creemos un filtro y añadámoslo.
 			FilterItem item = new FilterItem();
 			// DataType must be set before Value, because the Value setter converts the value using
@@ -488,7 +495,10 @@ namespace Cyrinex.Expertis.Engine
 			// requested type.
 			FieldName = field;
 			Operator = filterOp;
-			DataType = dataType;
+			// Automatic takes the type of the value (text for a null value).
+			DataType = dataType == FilterType.Automatic
+				? (filterValue == null || filterValue is DBNull ? FilterType.String : Filter.SystemTypeToFilterType(filterValue.GetType()))
+				: dataType;
 			Value = filterValue;
 		}
 
@@ -748,6 +758,23 @@ namespace Cyrinex.Expertis.Engine
 
 		public InListFilterItem(string field, object[] filterValues, FilterType dataType) : this(field, filterValues, dataType, true)
 		{
+		}
+
+		/// <summary>
+		/// The list's type is that of its first value (as FilterItem(field, value) takes it); an
+		/// empty list is numeric.
+		/// </summary>
+		public InListFilterItem(string field, object[] filterValues) : this(field, filterValues, ListType(filterValues), true)
+		{
+		}
+
+		private static FilterType ListType(object[] filterValues)
+		{
+			foreach (object v in filterValues)
+			{
+				if (v != null && !(v is DBNull)) return Filter.SystemTypeToFilterType(v.GetType());
+			}
+			return FilterType.Numeric;
 		}
 
 		public InListFilterItem(string field, object[] filterValues, FilterType dataType, bool isInList) : this(field, dataType, isInList)

@@ -22,7 +22,15 @@ namespace Cyrinex.Expertis.Engine
         // ... and the search controls DateType (NoLike for a date range), StringType, Numerica and SiNo.
         DateType = DateTime, NoLike = DateTime, StringType = String, Numerica = Numeric, SiNo = Boolean,
         // ... and the screens Number, Integer, Bool and DateOnly.
-        Number = Numeric, Integer = Numeric, Bool = Boolean, DateOnly = DateTime
+        Number = Numeric, Integer = Numeric, Bool = Boolean, DateOnly = DateTime,
+        // ... and the purchase processes CaseSensitive for a list compared as exact text.
+        CaseSensitive = String,
+        // ... and the accounting processes NumberList for a list of numbers, and Automatic for a
+        // value whose type the filter takes from the value itself (as Add(field, operator, value)).
+        NumberList = Numeric,
+        Automatic = 5,
+        // ... and the item price updates StartByString for a text code.
+        StartByString = String
     }
     #endregion
 }

@@ -9,6 +9,11 @@ namespace Cyrinex.Expertis.Engine
         ChildMode = 1,
         ComplementaryMode = 2,
         // Names the controls use for data read on its own, not linked to the primary record.
-        None = NoRelation, Empty = NoRelation, Master = NoRelation, All = NoRelation, Lookup = NoRelation, Parent = NoRelation
+        None = NoRelation, Empty = NoRelation, Master = NoRelation, All = NoRelation, Lookup = NoRelation, Parent = NoRelation,
+        // ... and the item dialogs (routes, structures, tools, trades), whose grids are requeried by hand.
+        Off = NoRelation, OneToMany = NoRelation, Blocked = NoRelation, WithoutRelations = NoRelation,
+        AccessDetails = NoRelation, Includes = NoRelation,
+        // The item screens' grids linked to the record in the header.
+        Cabecera = ChildMode
     }
 }

@@ -7,6 +7,9 @@ namespace Cyrinex.Expertis.Engine
         /// </summary>
         ActiveRecord = 0, AllRecords = 1,
         // Names the screens use: the active record only, or every record.
-        None = ActiveRecord, Requery = AllRecords, AfterDelete = AllRecords
+        None = ActiveRecord, Requery = AllRecords, AfterDelete = AllRecords,
+        // ... and the item dialogs: the active record only (No, NeverRequery), or every record
+        // (Always, AllDetailRecords).
+        No = ActiveRecord, NeverRequery = ActiveRecord, Always = AllRecords, AllDetailRecords = AllRecords
     }
 }

@@ -199,6 +199,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         taClienteSinCobro
         taBancoSinCobro
         taClienteBancoCobroC
+        VT_Exento = 5
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -206,12 +207,22 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Banco_a_Cliente
         Banco_a_EfectoDto
         Banco_a_EfectoDto_EfectoClte
+        Banco_a_Desc_Efectos = 1
+        Banco_a_Efectos_Clientes = 2
+        POR_REMESA = 0
+        AsientoUnicoRemesa = 0
+        POR_EFECTOS = 1
+        AsientoPorTipoEfecto = 1
+        Negociacion = 1
+        POR_FACTURAS = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoCaracteristica
         Valor
         Formula
+        ' The characteristic screen's name for a value entered.
+        entrada = Valor
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -283,6 +294,25 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         InmovilizadoCortoPlazo
         InmovilizadoLargoPlazo
         EfectosCartera = 13
+        ClienteEfectos = 2
+        ClienteGestionCobros = 3
+        ClienteAnticipo = 4
+        Banco = 6
+        ProveedorEfectos = 12
+        ClienteCarteraImpagados = 13
+        ProveedorRepartoAnticipo = 14
+        ClienteRepartoAnticipo = 15
+        BancoRepartoAnticipo = 16
+        ART = Articulo
+        CLI = Cliente
+        CEC = EfectosCliente
+        GCB = EfectosGestionCobros
+        ANT = Anticipos
+        CPR = Proveedor
+        BAN = BancoPropio
+        GCL = ClienteGrupo
+        GPR = ProveedorGrupo
+        CEP = EfectosProveedor
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -337,6 +367,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoConciliacionBancaria
         Automatico
         Manual
+        NoInicializado = -1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -397,6 +428,27 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ''' </summary>
         tcProtestoCheque = 70
         tcCierreOF = 71
+        AmortizacionInmovilizado = 5
+        CierreIVA = 6
+        Compensacion = 15
+        CSB43 = 16
+        COBRO = 2
+        RECIBIDO_EFECTOS_CLIENTE = 25
+        contaTipoApunteTesoreria = 3
+        DocFacturaBajaElemento = 10
+        TipoCajaEfectivo = 20
+        contAsientoPredefinido = 36
+        RegularizacionDivisas = 37
+        trfPrcContabilizacionACProvision = 41
+        eTipoContabLineaMovtoStock = 34
+        eTipoContabLineaSalidaMP = 39
+        eTipoContabLineaEntradaPT = 40
+        eTipoContabOFControl = 38
+        eTipoContabOFCierre = 71
+        Simulacion = 72
+        APLICACION_VALES_TICKET_ALBARAN = 73
+        Remesa = 4
+        ReciboDevuelto = 9
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -555,6 +607,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoGeneracionApunte
         Automatico
         NoAutomatico
+        Manual = 1
+        Modificacion = 2
     End Enum
 End Namespace
 
@@ -656,12 +710,23 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tmSalRealquiler
         tmSalContraProyecto = 31
         tmActualizacionPrecioMedio = 32
+        Inventario = 0
+        AjusteInventarioAlza = 7
+        AjustePositivo = 7
+        AjusteInventarioBaja = 8
+        AjusteNegativo = 8
+        Entrada = 33
+        Salida = 34
+        DevolucionAlmacen = 35
+        DevolucionProveedor = 36
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoMovimientoCaja
         tmcSalida
         tmcEntrada
+        Compra = 0
+        Venta = 1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -669,6 +734,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpObra
         tpalquiler
         tpObraPromo
+        Manual = tpObra
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -721,6 +787,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpcRecepcion
         tpcProceso
         tpcControlFinal
+        ' The quality part's names: receipt (of supplies, and of a subcontracted operation, which is
+        ' checked by its operation's process plan), process control and final control.
+        Recepcion = tpcRecepcion
+        RecepcionASalidaAprovisionamientos = tpcRecepcion
+        Proceso = tpcProceso
+        ControlProceso = tpcProceso
+        PautaProceso = tpcProceso
+        ControlPautaProceso = tpcProceso
+        RecepcionEnProduccion = tpcProceso
+        ControlFinal = tpcControlFinal
+        ProductoFinal = tpcControlFinal
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -740,6 +817,18 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PorCuenta
         PorCentro
         PorAgrupacion
+        Contable = 0
+        PlanContable = 0
+        PresupSinAgrupacion = 0
+        CentroCoste = 1
+        Analitica = 1
+        Agrupacion = 2
+        SoloAgrupacion = 2
+        CentroCosteYAgrupacion = 3
+        PresupConAgrupacion = 3
+        AnaliticaAgrupada = 3
+        Comercial = 4
+        todos = -1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -747,6 +836,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         RemesaAlCobro
         RemesaAlDescuento
         RemesaAnticipo
+        Cobro = 0
+        Descuento = 1
+        Anticipos = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -786,6 +878,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoValor
         Discreto
         Continuo
+        ' The characteristic screen's names: a list of values (defecto) or a range (rango).
+        defecto = Discreto
+        rango = Continuo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -886,12 +981,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         aclComponente
         aclSubcontratacion
         aclRealquiler
+        ' A subcontracted operation's line, whose material is discounted from the supplier's stock.
+        LineaADescontar = aclSubcontratacion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumacsTipoArticulo
         acsCompra
         acsFabrica
+        ' The lead-time update screen's names.
+        Compra = acsCompra
+        Fabricación = acsFabrica
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -907,6 +1007,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         avlNoFacturado
         avlParcFacturado
         avlFacturado
+        NO = 0
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -914,6 +1015,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         avlNoActualizado
         avlActualizado
         avlSinGestion
+        Pendiente = 0
+        stkEstadoPdte = 0
+        stkEstadoVendido = 1
+        ' Maintenance lines' name for a line without stock management.
+        NoGestionadoStock = avlSinGestion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -930,6 +1036,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PorCentroGestion
         PorAgrupacion
         PorPatrimonio
+        General = 0
+        Agrupado = 2
+        Trial = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -947,12 +1056,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         RealTributario = 8
         VariacionRealTributario = 9
         NotasMemoria = 10
+        Notas = 10
+        VariacionesAcumuladas = 5
+        VariacionesPresupuestos = 7
+        RealConIVA = 11
+        VariacionRealConIva = 12
+        VariacionesPorcentaje = 13
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumbpTipoFecha
         FechaApunte
         FechaCierre
+        FechaContable = 0
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -960,6 +1076,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PorMeses
         Acumulado
         Patrimonio
+        Periodos = 0
+        bpInfNormal = 0
+        bpInfDetallado = 1
+        Patrimonial = 2
+        EstadoBalance = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -972,6 +1093,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumbpTipoPeriodo
         PorPeriodo
         PorFecha
+        PorMeses = 0
+        PorRangoFechas = 1
+        Anual = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -999,6 +1123,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cdDireccionEnvio
         cdDireccionFactura
         cdDireccionGiro
+        Envio = cdDireccionEnvio
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1087,6 +1212,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         fvcNormal
         fvcAnticipo
         fvcFinal
+        Rectificativa = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1257,12 +1383,21 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumocdEstadoCliente
         ecPendiente
         ecActualizado
+        Pendiente = ecPendiente
+        SinActualizar = ecPendiente
+        Actualizado = ecActualizado
+        ActualizadoCorrectamente = ecActualizado
+        EstaActualizado = ecActualizado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumocdEstadoCompraVenta
         ecvPendiente
         ecvLanzado
+        SinGestion = ecvPendiente
+        Pendiente = ecvLanzado
+        Completado = 2
+        ActualizadoCorrectamente = Completado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1293,6 +1428,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         orSolicitud
         orObras
         orMantenimiento
+        ' The purchase offer processes also name the origins: a manual offer (of unknown origin),
+        ' one from requests, one from maintenance, and one copied from other offers.
+        Manual = 0
+        Desconocido = 0
+        Solicitudes = 1
+        Mantenimiento = 3
+        OfertaCompras = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1482,6 +1624,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ortHoras
         ortMinutos
         ortSegundos
+        ' The operation screens' names.
+        Dias = ortDias
+        Horas = ortHoras
+        Minutos = ortMinutos
+        Segundos = ortSegundos
+        ' The maintenance part's names; Unidades prices planned lines per unit rather than per time.
+        Dia = ortDias
+        Hora = ortHoras
+        Minuto = ortMinutos
+        Segundo = ortSegundos
+        Unidades = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

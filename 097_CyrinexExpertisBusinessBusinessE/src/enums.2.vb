@@ -96,6 +96,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Horas
         Minutos
         Segundos
+        ' The operation screens' name for the hour.
+        UDHora = Horas
     End Enum
 
     Public Enum enumplEstadoLinea
@@ -106,6 +108,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumtoTipoOT
         Correctivo
         Preventivo
+        PREVENTIVAS = 1
         Inversiones
         Control
         Resto
@@ -173,6 +176,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Diario
         AsientoPredeterminado
         AsientoNuevo
+        Cabecera = 0
+        CentrodeCoste = 0
+        Lineas = 1
+        Orden = 1
+        CabeceraLineas = 2
     End Enum
 
     Public Enum enumtbTipo
@@ -187,6 +195,21 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AcumulaSaldoPatrimonio
         ImporteCambioPatrimonio
         SumaSaldoDeIdentificadorPatrim
+        Ninguno = 0
+        Cabecera = 2
+        tbPas = 3
+        tbDebe = 5
+        tbHaber = 6
+        tbSaldoCuentaPatrimonio = 8
+        tpCuStrSaldos = 11
+        tpCuenta = 12
+        tpSubCuenta = 13
+        tpSubGrupo = 14
+        tpTextoDetalleTotalizado = 15
+        tpSaldoTotalizado = 16
+        tpSaldoReglas = 17
+        tpTextoTotalizador = 18
+        tpSumatoriaTotalizador = 19
     End Enum
 
     Public Enum enumstkValoracionFIFO
@@ -200,6 +223,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         taPrecioFIFOMvto
         taPrecioMedio
         taPrecioUltCompra
+        ' The item type screen's names: the default criterion (Inventario, the standard price)
+        ' and the frozen average value.
+        Inventario = taPrecioEstandar
+        Valor_medio__Congelado_ = taPrecioMedio
     End Enum
 
     ''' <summary>
@@ -208,6 +235,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumtaValoracionSalidas
         taRecalcular = 1
         taMantenerPrecio = 2
+        ' No choice made (the item type screen).
+        Ninguno = 0
     End Enum
 
     ''' <summary>
@@ -237,6 +266,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         scPedido
         scDenegada
         scCerrada
+        ' The purchase processes also name a request line's states: pending (new), quoted or
+        ' ordered in part or whole (Tramitada), cancelled (denied) and closed.
+        scEstPendiente = 0
+        Tramitada = 1
+        enumscEstTramitado = 1
+        Cancelada = 3
+        Cerrada = 4
     End Enum
 
     Public Enum enumprtTipoParametro
@@ -247,11 +283,32 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         prtDouble
         prtEnumerado
         prtEntidad
+        ' The parameters screen's names: yes/no, text, a number typed as text (DateTime), a
+        ' decimal, a date, an enumeration's member and an entity's value (Tablas)...
+        BooleanValue = prtBoolean
+        [String] = prtString
+        DateTime = prtInteger
+        [Double] = prtDouble
+        DateValue = prtDate
+        Enumerado = prtEnumerado
+        Tablas = prtEntidad
+        ' ... and the parameters query's (a yes/no list, one-line texts, a long text, an
+        ' enumeration, an advanced search).
+        ltxSiNo = prtBoolean
+        lgcLogico = prtBoolean
+        ltxTexto = prtDate
+        ltxTextoCorto = prtInteger
+        lmnNumerico = prtDouble
+        ltxTextoLargo = prtString
+        ltxEnumerado = prtEnumerado
+        ltxBusqAvanzada = prtEntidad
     End Enum
 
     Public Enum enumrControlProduccion
         rNo
         rSi
+        ' The route screens' name for always controlled.
+        CPSiempre = rSi
     End Enum
 
 
@@ -298,6 +355,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumtrTipoOperacion
         trInterna
         trExterna
+        eOpeProduccionInterno = 0
+        ' The route screens' names.
+        Interna = trInterna
+        Externa = trExterna
     End Enum
 
     Public Enum enumtvcEstadoTransporte
@@ -331,6 +392,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpmInventario
         tpmOutput
         tpmInput
+        Ajuste = 0
+        Consumo = 1
+        Entrada = 2
+        TipoEntrada = 2
     End Enum
 
 End Namespace

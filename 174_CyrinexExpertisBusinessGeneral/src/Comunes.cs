@@ -11,7 +11,7 @@ namespace Cyrinex.Expertis.Business.General
     /// Tasks shared by the business processes: transactions, saving and deleting rows and
     /// documents inside update/delete processes, and margin calculations.
     /// </summary>
-    public class Comunes
+    public partial class Comunes
     {
         #region Transacciones
 
@@ -46,12 +46,21 @@ namespace Cyrinex.Expertis.Business.General
 
         #region Grabación
 
-        /// <summary>Saves the row's table (the row included) through the engine.</summary>
+        /// <summary>Saves the row through the engine.</summary>
         [Task]
         public static void UpdateEntityRow(DataRow data, ServiceProvider services)
         {
             if (data == null || data.RowState == DataRowState.Unchanged || data.RowState == DataRowState.Detached) return;
-            BusinessHelper.UpdateTable(data.Table);
+            // A copy of the row is saved (saving accepts its changes), so the row keeps its state and
+            // original values for the tasks after the save; BusinessHelper.Update accepts it at the end.
+            DataTable copy = data.Table.Clone();
+            copy.ImportRow(data);
+            BusinessHelper.UpdateTable(copy);
+            foreach (DataColumn column in copy.Columns)
+            {
+                if (!column.ReadOnly && string.IsNullOrEmpty(column.Expression) && !Equals(data[column.ColumnName], copy.Rows[0][column]))
+                    data[column.ColumnName] = copy.Rows[0][column];
+            }
         }
 
         [Task]
@@ -71,10 +80,16 @@ namespace Cyrinex.Expertis.Business.General
         [Task]
         public static void MarcarComoActualizado(object data, ServiceProvider services)
         {
+            // Tells BusinessHelper.Update that the process saved the data itself, so the package
+            // is not saved again by default (a package-mode process may pass any object here).
+            UpdateProcessContext context = null;
+            if (services != null && services.TryGetValue<UpdateProcessContext>(out context)) context.Updated = true;
             if (data is DataRow)
             {
+                // Inside an update the engine accepts the row when the process ends, so the tasks
+                // after this one still see what changed.
                 DataRow row = (DataRow)data;
-                if (row.RowState != DataRowState.Detached) row.AcceptChanges();
+                if (context == null && row.RowState != DataRowState.Detached) row.AcceptChanges();
             }
             else if (data is Document)
             {

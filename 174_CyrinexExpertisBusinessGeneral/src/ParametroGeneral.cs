@@ -45,6 +45,7 @@ namespace Cyrinex.Expertis.Business.General
         public string TipoAlbaranDeDeposito { get { return Valor("TAD", p => p.TipoAlbaranDeDeposito()); } }
         public string TipoAlbaranDeConsumo { get { return Valor("TAC", p => p.TipoAlbaranDeConsumo()); } }
         public string TipoAlbaranRetornoAlquiler { get { return Valor("TARA", p => p.TipoAlbaranRetornoAlquiler()); } }
+        public bool AplicacionGestionAlquiler { get { return Valor("GESTALQ", p => p.AplicacionGestionAlquiler()); } }
         public string ContadorProvisionalTPV { get { return Valor("CPT", p => p.ContadorProvisionalTPV()); } }
         public string OperacionRecuperacionPorDefecto { get { return Valor("ORD", p => p.OperacionRecuperacionPorDefecto()); } }
         public string ServidorTimeStampCert { get { return Valor("TSA", p => p.ServidorTimeStampCert()); } }

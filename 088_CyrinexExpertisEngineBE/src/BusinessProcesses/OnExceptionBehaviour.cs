@@ -20,6 +20,15 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
         /// <summary>
         /// Detiene la ejecución de la tarea no continúa con la siguiente y sale de la tarea en la cual se genera el error.
         /// </summary>
-        Exit
+        Exit,
+        // The business processes also call a loop that goes on with the next element after a
+        // failed one ContinueNextElement or Ignore, and one that raises the error Error.
+        ContinueNextElement = NextLoop,
+        Ignore = NextLoop,
+        Error = ThrowException,
+        // ... and the accounting processes ContinueNextTask or DoNothing for a loop that goes on
+        // with the next element.
+        ContinueNextTask = NextLoop,
+        DoNothing = NextLoop
     }
 }
