@@ -16,7 +16,7 @@ Public Class AsientoCabGasto
     Public IDCContableBanco As String
     Public ImporteTotal As Double
 
-    Public Sub New(ByVal IDEjercicio As String, ByVal FechaApunte As DateTime, ByVal IDTipoApunte As Lornezo.Business.BusinessEnum.enumDiarioTipoApunte, ByVal AgruparPorBanco As Boolean)
+    Public Sub New(ByVal IDEjercicio As String, ByVal FechaApunte As DateTime, ByVal IDTipoApunte As BusinessEnum.enumDiarioTipoApunte, ByVal AgruparPorBanco As Boolean)
         MyBase.New(IDEjercicio, FechaApunte, IDTipoApunte)
         Me.AgruparPorBanco = AgruparPorBanco
     End Sub

@@ -74,8 +74,8 @@ Public Class ConciliacionBancaria
             ' next checks run anyway.
             ultimaFechaConciliada = ProcessServer.ExecuteTask(Of DataEjercicioCuenta, Date)(AddressOf FechaNoExistenApuntesConciliados, data, services)
             If ultimaFechaConciliada = Date.MinValue Then
-                Dim todosApuntesConciliados As Boolean = ProcessServer.ExecuteTask(Of DataEjercicioCuenta, Boolean)(AddressOf TodosApuntesConciliados, data, services)
-                If todosApuntesConciliados Then
+                Dim bTodosApuntesConciliados As Boolean = ProcessServer.ExecuteTask(Of DataEjercicioCuenta, Boolean)(AddressOf TodosApuntesConciliados, data, services)
+                If bTodosApuntesConciliados Then
                     ultimaFechaConciliada = ProcessServer.ExecuteTask(Of DataEjercicioCuenta, Date)(AddressOf FechaTodosApuntesConciliados, data, services)
                 Else
                     ultimaFechaConciliada = ProcessServer.ExecuteTask(Of DataEjercicioCuenta, Date)(AddressOf FechaAlgunApunteSinConciliar, data, services)

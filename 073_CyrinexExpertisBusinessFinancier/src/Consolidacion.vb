@@ -230,7 +230,7 @@ Public Class Consolidacion
 
         Try
             Dim ots As New EjercicioContable
-            Dim dtEjer As DataTable = ots.Filter(Nothing, Nothing, Nothing)
+            Dim dtEjer As DataTable = ots.Filter()
             For Each row As DataRow In dtEjer.Rows
                 Dim newrow As DataRow = dtEjercicios.NewRow
                 newrow("IDEmpresaConsolidacion") = data.IDDataBase

@@ -25,7 +25,7 @@ Public Class ContabilizacionEfectos
     <Task()> Public Shared Sub PrepararInformacionProceso(ByVal data As DataDescontabilizacion, ByVal services As ServiceProvider)
         ' A missing NuevaSituacion becomes -1. Every later check needs a value >= 0 before it
         ' changes Situacion, so -1 means the payment status is kept.
-        Dim info As New ProcessInfoContabilizacion(Nz(data.NuevaSituacion, -1))
+        Dim info As New ProcessInfoContabilizacion(CInt(Nz(data.NuevaSituacion, -1)))
         services.RegisterService(info)
     End Sub
 

@@ -136,7 +136,7 @@ Public Class ContabilizacionGastos
             oData.Descontabilizar = True
             ' With Descontabilizar set, ValidarEstado decides the new status, which is not
             ' always No.
-            oTable.Rows(0)("Contabilizado") = ProcessServer.ExecuteTask(Of Lornezo.Business.General.Comunes.DataValidarEstado, Integer)(AddressOf Lornezo.Business.General.Comunes.ValidarEstado, oData, services)
+            oTable.Rows(0)("Contabilizado") = ProcessServer.ExecuteTask(Of General.Comunes.DataValidarEstado, Integer)(AddressOf General.Comunes.ValidarEstado, oData, services)
             oTable.Rows(0)("FechaContabilizacion") = DBNull.Value
             If oProcessInfo.NuevaSituacion >= 0 Then
                 oTable.Rows(0)("Pagado") = oProcessInfo.NuevaSituacion

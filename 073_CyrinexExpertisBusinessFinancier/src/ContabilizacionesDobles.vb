@@ -19,7 +19,7 @@ Public Class ContabilizacionesDobles
     ''' </summary>
     ''' <param name="IDDocumento">Identificador externo del documento</param>
     ''' <param name="TipoApunte">Tipo de Apunte</param>
-    Public Sub AddElement(ByVal IDDocumento As Object, ByVal TipoApunte As Lornezo.Business.BusinessEnum.enumDiarioTipoApunte)
+    Public Sub AddElement(ByVal IDDocumento As Object, ByVal TipoApunte As BusinessEnum.enumDiarioTipoApunte)
         ' The key is the document ID and the numeric value of the type, joined by "/_" and
         ' uppercased. For example, document 15 with type value 3 gives "15/_3".
         Dim strKey As String = UCase(CStr(IDDocumento) & "/_" & CStr(TipoApunte))
@@ -34,7 +34,7 @@ Public Class ContabilizacionesDobles
     ''' <param name="IDDocumento">Identificador externo del documento</param>
     ''' <param name="TipoApunte">Tipo de Apunte</param>
     ''' <returns>Devuelve TRUE si existe en la lista, en c.c. devuelve FALSE</returns>
-    Public Function ExistElement(ByVal IDDocumento As Object, ByVal TipoApunte As Lornezo.Business.BusinessEnum.enumDiarioTipoApunte) As Boolean
+    Public Function ExistElement(ByVal IDDocumento As Object, ByVal TipoApunte As BusinessEnum.enumDiarioTipoApunte) As Boolean
         ' Must build the key exactly as AddElement does, or lookups will miss.
         Dim strKey As String = UCase(CStr(IDDocumento) & "/_" & CStr(TipoApunte))
         Return mLista.ContainsKey(strKey)

@@ -22,6 +22,7 @@ Public Class PrcContabilizacionAlbaranCompra
   End Sub
 
   <Task()> Public Shared Function PrepararDatosContabilizar(ByVal data As DataPrcContabilizacionAC, ByVal services As ServiceProvider) As AsientoCab()
+    Dim asientos As AsientoCab()
     Dim parametro As ParametroContabilidad = services.GetService(Of ParametroContabilidad)
     Dim dtLineasContabilizar As DataTable
     Dim idLineas(data.IDLineaAlbaran.Length - 1) As Object
@@ -52,7 +53,7 @@ Public Class PrcContabilizacionAlbaranCompra
 
     ' The result starts empty. Each delivery-note line adds zero, one or two entries, and the
     ' array grows by one slot per entry.
-    ReDim PrepararDatosContabilizar(-1)
+    ReDim asientos(-1)
 
     Dim idAlb As List(Of Object) = (From cual As DataRow In dtLineasContabilizar _
                               Select cual("IDLineaAlbaran") Distinct).ToList
@@ -110,29 +111,30 @@ Public Class PrcContabilizacionAlbaranCompra
           End If
           Dim importe As Double = Nz(row("Importe"), 0)
           If Length(sIDEjercicio) > 0 Then
-            ReDim Preserve PrepararDatosContabilizar(PrepararDatosContabilizar.Length)
-            PrepararDatosContabilizar(PrepararDatosContabilizar.Length - 1) = New AsientoCab(sIDEjercicio, dtFecha, tipoAsiento)
+            ReDim Preserve asientos(asientos.Length)
+            asientos(asientos.Length - 1) = New AsientoCab(sIDEjercicio, dtFecha, tipoAsiento)
             Dim ced As New ElementoContabilizar
-            ced.DescApunte = PrepararDatosContabilizar(PrepararDatosContabilizar.Length - 1).DescApunte
+            ced.DescApunte = asientos(asientos.Length - 1).DescApunte
             ced.IDDocumento = row("IDLineaAlbaran")
             ced.NDocumento = row("NAlbaran") & String.Empty
             ced.Row = row
-            PrepararDatosContabilizar(PrepararDatosContabilizar.Length - 1).Add(ced)
+            asientos(asientos.Length - 1).Add(ced)
           End If
           If Length(sIDEjercicioMulti) > 0 Then
-            ReDim Preserve PrepararDatosContabilizar(PrepararDatosContabilizar.Length)
-            PrepararDatosContabilizar(PrepararDatosContabilizar.Length - 1) = New AsientoCab(sIDEjercicioMulti, dtFecha, tipoAsiento)
+            ReDim Preserve asientos(asientos.Length)
+            asientos(asientos.Length - 1) = New AsientoCab(sIDEjercicioMulti, dtFecha, tipoAsiento)
             Dim ced As New ElementoContabilizar
-            ced.DescApunte = PrepararDatosContabilizar(PrepararDatosContabilizar.Length - 1).DescApunte
+            ced.DescApunte = asientos(asientos.Length - 1).DescApunte
             ced.IDDocumento = row("IDLineaAlbaran")
             ced.NDocumento = row("NAlbaran") & String.Empty
             ced.Row = row
-            PrepararDatosContabilizar(PrepararDatosContabilizar.Length - 1).Add(ced)
+            asientos(asientos.Length - 1).Add(ced)
           End If
 
         End If
       Next
     End If
+    Return asientos
   End Function
 
 End Class

@@ -59,7 +59,7 @@ Partial Public Class DiarioContable
     Public Class DataDeleteWhereFilter
         Public IDEjercicio As String
         Public Filtro As Filter
-        Public Sub New(ByVal IDEjercicio As String, ByVal Filtro As Filter)
+        Public Sub New(ByVal IDEjercicio As String, Optional ByVal Filtro As Filter = Nothing)
             Me.IDEjercicio = IDEjercicio
             Me.Filtro = Filtro
         End Sub
@@ -522,7 +522,7 @@ Partial Public Class DiarioContable
             ' literal early. The date is sent as yyyyMMdd (eight digits, year first), which SQL
             ' Server reads the same way whatever the session language or date format.
             strConsulta = "SELECT " & strEsquemaBD & ".fDivisaCambio('" & Replace(data.IDDivisa, "'", "''") & "', '" & Format(data.Fecha, "yyyyMMdd") & "') AS CambioDivisa"
-            dt = New DataEngine().Filter(strConsulta, Nothing, Nothing, Nothing, False, False)
+            dt = New DataEngine().Filter(strConsulta, CType(Nothing, IFilter), Nothing, Nothing, False, False)
             ' An empty result leaves dCambio at its default of 0.
             If dt.Rows.Count > 0 Then
                 ' A NULL from the function becomes 0, so "no rate for that date" also comes back

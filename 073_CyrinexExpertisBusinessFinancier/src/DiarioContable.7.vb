@@ -66,7 +66,7 @@ Partial Public Class DiarioContable
                 ' This runs inside the loop because each pass appends a new "@j@" template.
                 ' Earlier copies are already replaced, so only the current month changes. For
                 ' example, k=3 gives [3], [3D] and [3H].
-                sqlCampos = Replace(sqlCampos, "@j@", k)
+                sqlCampos = Strings.Replace(sqlCampos, "@j@", k)
             Next
             sqlCampos = sqlCampos & "@Porcentaje@ * SUM(@strViewSource@.[Saldo]) AS [Saldo]" & vbNewLine
             If Length(data.IDCentroCosteDesde) = 0 AndAlso _
@@ -103,7 +103,7 @@ Partial Public Class DiarioContable
             ' This replaces on the whole accumulated text on every pass. Earlier parts no longer
             ' contain "@i@", so only the part just added takes the current i. For example, i=4
             ' gives left(...Cuenta,4).
-            sqlCreacionTablaCuentaSaldoGeneralPorMeses = Replace(sqlCreacionTablaCuentaSaldoGeneralPorMeses, "@i@", i)
+            sqlCreacionTablaCuentaSaldoGeneralPorMeses = Strings.Replace(sqlCreacionTablaCuentaSaldoGeneralPorMeses, "@i@", i)
         Next
 
         ' Elige la vista que se va a emplear para ejecutar los saldos
@@ -112,7 +112,7 @@ Partial Public Class DiarioContable
 
         ' "@strViewSource@" stays in the text until here, and the view is chosen only once for all
         ' seven parts.
-        sqlCreacionTablaCuentaSaldoGeneralPorMeses = Replace(sqlCreacionTablaCuentaSaldoGeneralPorMeses, "@strViewSource@", strViewSource)
+        sqlCreacionTablaCuentaSaldoGeneralPorMeses = Strings.Replace(sqlCreacionTablaCuentaSaldoGeneralPorMeses, "@strViewSource@", strViewSource)
 
         ' The remaining placeholders, such as @Porcentaje@ and @IDEjercicio@, are left for
         ' ReemplazarParametrosConsulta.
@@ -284,15 +284,15 @@ Partial Public Class DiarioContable
         ' The comma is swapped for a dot so SQL reads it as a decimal, so 50 becomes "0,5" and
         ' then "0.5".
         Dim strPorcentaje As String = data.Porcentaje / 100
-        strPorcentaje = Replace(strPorcentaje, ",", ".")
+        strPorcentaje = Strings.Replace(strPorcentaje, ",", ".")
 
         Dim strFiltroCC As String = String.Empty
         If Length(data.IDCentroGestionDesde) > 0 Then
             ' Doubling single quotes keeps the value inside the SQL literal.
-            strFiltroCC = " AND IdCentroGestion>='" & Replace(data.IDCentroGestionDesde, "'", "''") & "'" & vbNewLine
+            strFiltroCC = " AND IdCentroGestion>='" & Strings.Replace(data.IDCentroGestionDesde, "'", "''") & "'" & vbNewLine
         End If
         If Length(data.IDCentroGestionHasta) > 0 Then
-            strFiltroCC = strFiltroCC & " AND IdCentroGestion<='" & Replace(data.IDCentroGestionHasta, "'", "''") & "'" & vbNewLine
+            strFiltroCC = strFiltroCC & " AND IdCentroGestion<='" & Strings.Replace(data.IDCentroGestionHasta, "'", "''") & "'" & vbNewLine
         End If
 
         Dim strSQL As String = String.Empty
@@ -331,13 +331,13 @@ Partial Public Class DiarioContable
         End If
 
 
-        strSQL = Replace(strSQL, "@Porcentaje@", strPorcentaje)
-        strSQL = Replace(strSQL, "@IDEjercicio@", Quoted(data.IDEjercicio))
-        strSQL = Replace(strSQL, "#Mes#", strMesApunte)
-        strSQL = Replace(strSQL, "@MesDesde@", data.MesDesde)
-        strSQL = Replace(strSQL, "@MesHasta@", data.MesHasta)
-        strSQL = Replace(strSQL, "@ObraDesde@", data.IDObraDesde)
-        strSQL = Replace(strSQL, "@ObraHasta@", data.IDObraHasta)
+        strSQL = Strings.Replace(strSQL, "@Porcentaje@", strPorcentaje)
+        strSQL = Strings.Replace(strSQL, "@IDEjercicio@", Quoted(data.IDEjercicio))
+        strSQL = Strings.Replace(strSQL, "#Mes#", strMesApunte)
+        strSQL = Strings.Replace(strSQL, "@MesDesde@", data.MesDesde)
+        strSQL = Strings.Replace(strSQL, "@MesHasta@", data.MesHasta)
+        strSQL = Strings.Replace(strSQL, "@ObraDesde@", data.IDObraDesde)
+        strSQL = Strings.Replace(strSQL, "@ObraHasta@", data.IDObraHasta)
         ' Sorting is passed as strOrderBy rather than appended to strSQL.
         dtCuentaSaldoCentroGestion = GetData(strSQL, , "", strOrderBy)
 

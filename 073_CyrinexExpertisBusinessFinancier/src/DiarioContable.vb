@@ -182,10 +182,10 @@ Partial Public Class DiarioContable
             End If
 
             Dim oDCapunteCentroBusiness As New DiarioContableCentro
-            dtApuntesCentro = oDCapunteCentroBusiness.Filter(Nothing, IDAsientos, Nothing)
+            dtApuntesCentro = oDCapunteCentroBusiness.Filter(wherePart:=IDAsientos)
 
             Dim oDCapunteBusiness As New DiarioContable
-            dtApuntes = oDCapunteBusiness.Filter(Nothing, IDApuntes, Nothing)
+            dtApuntes = oDCapunteBusiness.Filter(wherePart:=IDApuntes)
 
             prcAddApuntes = New DataPrcAddApuntes(dtApuntes, dtApuntesCentro, False)
 

@@ -13,7 +13,7 @@ Imports System.Data.Common
 ''' on other years, default-year lookup, VAT settlement and declaration close or undo, and creation
 ''' of new years from an origin.
 ''' </summary>
-Public Class EjercicioContable : Inherits BusinessHelper
+Partial Public Class EjercicioContable : Inherits BusinessHelper
 #Region "Declaraciones"
     Private Const cnEntidad As String = "tbMaestroEjercicio"
 
@@ -591,7 +591,7 @@ Public Class EjercicioContable : Inherits BusinessHelper
     ''' <param name="services"></param>
     ''' <returns>Devuelve la constante del proceso de validación</returns>
     <Task()> Public Shared Function ValidaCuentaAuxiliar(ByVal data As DataValidaCuentaAuxiliar _
-                                                                , ByVal services As ServiceProvider) As Lornezo.Business.BusinessEnum.enumCuenta
+                                                                , ByVal services As ServiceProvider) As BusinessEnum.enumCuenta
         Dim PCInfo As New PlanContableInfo
         PCInfo.Fill(data.idEjercicio, data.idCuenta)
         Dim EstadoCuenta As enumCuenta

@@ -45,7 +45,7 @@ Public Class PrcAddApuntesGasto
     <Task()> Public Shared Sub TratarElementosContabilizadosCorrectamente(ByVal data As DataResultadoAddApuntes, ByVal services As ServiceProvider)
         Dim oResultado As DataResultadoAddApuntes = services.GetService(Of DataResultadoAddApuntes)()
         If Not oResultado.Estados Is Nothing Then
-            For Each eApunte As Lornezo.Business.Financiero.DataAsientoEstado In oResultado.Estados.Items.Values
+            For Each eApunte As DataAsientoEstado In oResultado.Estados.Items.Values
                 If eApunte.Estado = Estado.Modificada Then
                     Dim filtroApuntesGenerados As New Filter
                     filtroApuntesGenerados.Add(New StringFilterItem("IDEjercicio", eApunte.IDEjercicio))

@@ -34,7 +34,7 @@ Public Class PrcAddApuntesMovimiento
             Dim IDMovimientos() As Integer
             For Each datae As DataAsientoEstado In des.Estados.Items.Values
                 ' Only entries that reached the journal state have their movements linked.
-                If datae.Estado = Cyrinex.Expertis.Engine.BE.ContabilizadoraEnum.Diario Then
+                If datae.Estado = ContabilizadoraEnum.Diario Then
                     flt = New Filter
                     flt.Add(New StringFilterItem("IDEjercicio", datae.IDEjercicio))
                     flt.Add(New NumberFilterItem("NAsiento", datae.NAsiento))

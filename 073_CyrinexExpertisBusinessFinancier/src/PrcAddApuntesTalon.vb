@@ -17,10 +17,10 @@ Public Class PrcAddApuntesTalon
     Inherits Engine.BE.BusinessProcesses.Process(Of DataPrcAddApuntesSituacion, DataResultadoAddApuntes)
 
     Public Overrides Sub RegisterTasks()
-        AddTask(AddressOf PrepararInformacionProceso)
+        AddTask(Of DataPrcAddApuntesSituacion)(AddressOf PrepararInformacionProceso)
         AddProcess(Of PrcAddApuntes)()
 
-        AddTask(AddressOf TratarElementosContabilizadosCorrectamente)
+        AddTask(Of DataResultadoAddApuntes)(AddressOf TratarElementosContabilizadosCorrectamente)
         AddTask(Of Object, DataResultadoAddApuntes)(AddressOf ProcesoAddApuntes.GetResultadoAddApuntes)
     End Sub
 

@@ -34,7 +34,7 @@ Public Class PrcContabilizacionAmortizacion
 
         filter = New Filter
         filter.Add(New GuidFilterItem("IDProcess", data.IDProcess))
-        data1 = (New DataEngine)().Filter(nombreTabla, filter, Nothing, Nothing, False, False)
+        data1 = (New DataEngine).Filter(nombreTabla, filter, Nothing, Nothing, False, False)
         ' Sorting by IDDocumento keeps each document's rows together, so the change check opens
         ' one entry per document.
         filaAmortizaciones = data1.Select(Nothing, "IDDocumento")

@@ -28,7 +28,7 @@ Public Class PrcContabilizacionBajaParcial
 
         filter = New Filter
         filter.Add(New GuidFilterItem("IDProcess", data.IDProcess))
-        data1 = (New DataEngine)().Filter("SimulacionContableBajaParcial", filter, Nothing, Nothing, False, False)
+        data1 = (New DataEngine).Filter("SimulacionContableBajaParcial", filter, Nothing, Nothing, False, False)
         ' Sorting by IDDocumento keeps each document's rows together, so the change check opens
         ' one entry per document.
         filaAmortizaciones = data1.Select(Nothing, "IDDocumento")

@@ -12,15 +12,15 @@ Imports Cyrinex.Expertis.Business.BusinessEnum
 ''' PrcCrearAsientoMovimiento.
 ''' </summary>
 Public Class PrcContabilizacionMovimiento
-    Inherits Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process(Of DataPrcContabilizacionMovimiento, Cyrinex.Expertis.Business.General.ResultContabilizacion)
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process(Of DataPrcContabilizacionMovimiento, ResultContabilizacion)
 
     Public Overrides Sub RegisterTasks()
         Me.AddTask(Of DataPrcContabilizacionMovimiento)(AddressOf ProcesoContabilizacion.DatosIniciales)
-        Me.AddTask(Of DataPrcContabilizacionMovimiento, Cyrinex.Expertis.Engine.BE.AsientoCab())(AddressOf PrepararDatosContabilizar)
-        Me.AddTask(Of Cyrinex.Expertis.Engine.BE.AsientoCab())(AddressOf ProcesoContabilizacion.ValidarExistenDatosContabilizar)
+        Me.AddTask(Of DataPrcContabilizacionMovimiento, AsientoCab())(AddressOf PrepararDatosContabilizar)
+        Me.AddTask(Of AsientoCab())(AddressOf ProcesoContabilizacion.ValidarExistenDatosContabilizar)
         ' The creation process runs once per header returned by PrepararDatosContabilizar.
         Me.AddForEachTask(Of PrcCrearAsientoMovimiento)()
-        Me.AddTask(Of Object, Cyrinex.Expertis.Business.General.ResultContabilizacion)(AddressOf ProcesoContabilizacion.GetResultado)
+        Me.AddTask(Of Object, ResultContabilizacion)(AddressOf ProcesoContabilizacion.GetResultado)
     End Sub
 
     <Task()> Public Shared Function PrepararDatosContabilizar(ByVal data As DataPrcContabilizacionMovimiento, ByVal services As Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider) As AsientoCab()

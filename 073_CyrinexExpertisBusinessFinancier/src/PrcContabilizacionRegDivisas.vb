@@ -26,7 +26,7 @@ Public Class PrcContabilizacionRegDivisas
         Dim prmSql As String = ProcessServer.ExecuteTask(Of DiarioContable.DataGetSqlRegularizacionDivisas, String)(AddressOf DiarioContable.GetSqlRegularizacionDivisas, _
                                                                    prmFilter, _
                                                                    services)
-        Dim dtCC As DataTable = New DataEngine().Filter(prmSql, Nothing, Nothing, Nothing, False, False)
+        Dim dtCC As DataTable = New DataEngine().Filter(prmSql, CType(Nothing, IFilter), Nothing, Nothing, False, False)
         ' This starts as a zero-length array so growth by one works from the first row. With
         ' no rows, an empty array is returned.
         Dim aAsientosCab(-1) As AsientoCabDivisa

@@ -2,6 +2,7 @@ Option Compare Text
 
 Imports Cyrinex.Expertis.Business.Negocio.Contabilizacion.BusinessData.ProcesoContabilizacion
 Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses.ProcessServer
 Imports Cyrinex.Expertis.Engine
 Imports Cyrinex.Expertis.Business.Negocio.Contabilizacion.BusinessData
 Imports Cyrinex.Expertis.Business.BusinessEnum

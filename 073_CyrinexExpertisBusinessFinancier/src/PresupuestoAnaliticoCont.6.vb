@@ -8,7 +8,7 @@ Imports Cyrinex.Expertis.Engine.Data
 Imports Cyrinex.Expertis.Business.General
 Imports Cyrinex.Expertis.Business.Financiero.PresupuestoAnaliticoCont.DataGetPresupuestosReports
 Partial Public Class PresupuestoAnaliticoCont
-    Inherits BusinessHelper
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
 
 #Region "Tareas"
     <Task()> Public Shared Sub AñadirSaldosCuentasNoPresupuestadas(ByVal data As DataGetPresupuestosReports, ByVal services As ServiceProvider)

@@ -261,7 +261,7 @@ Partial Public Class PresupuestoAnaliticoCont
         Dim dtCierre As DataTable, drCierre As DataRow
         With New Cierre
             Dim fMeses As New Filter
-            fMeses.Add(New StringFilterItem("IDEjercicio", , data.Current.Item("IDEjercicio")))
+            fMeses.Add(New StringFilterItem("IDEjercicio", FilterOperator.Equal, data.Current.Item("IDEjercicio")))
             fMeses.Add(New IsNullFilterItem("FechaDesde", False))
             dtCierre = .Filter(fMeses)
         End With

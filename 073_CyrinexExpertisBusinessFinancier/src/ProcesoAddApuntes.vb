@@ -10,7 +10,7 @@ Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
 Imports Cyrinex.Expertis.Engine.DAL
 
 
-Public Class ProcesoAddApuntes
+Partial Public Class ProcesoAddApuntes
 
     ''' <summary>
     ''' Carries the exercise, the entry number, and the dataset from which that entry's lines and
@@ -481,8 +481,8 @@ Public Class ProcesoAddApuntes
     <Task()> Public Shared Sub ValidarPeriodoCerrado(ByVal data As DocumentoAsientoContable, ByVal services As ServiceProvider)
         Dim Estado As DataAsientoEstado, oDocumentosErroneos As DataResultadoAddApuntes
         oDocumentosErroneos = services.GetService(Of DataResultadoAddApuntes)()
-        If Not oDocumentosErroneos.Estados Is Nothing Then
-            If oDocumentosErroneos.Estados.GetEstado(data.IDEjercicio, data.NAsiento).Estado <> ResultadoADDApuntes.Correcto Then
+        If oDocumentosErroneos.Estados Is Nothing Then oDocumentosErroneos.Estados = New EstadosAsiento
+            If oDocumentosErroneos.Estados.GetEstado(data.IDEjercicio, data.NAsiento).Estado = ResultadoADDApuntes.Correcto Then
                 'Ejercicio cerrado.
                 If oDocumentosErroneos.Estados Is Nothing Then oDocumentosErroneos.Estados = New EstadosAsiento
                 Dim Ejercicio As EjercicioContableInfo
@@ -512,7 +512,6 @@ Public Class ProcesoAddApuntes
 
                 End If
             End If
-        End If
     End Sub
 
     <Task()> Public Shared Sub ValidarAnaliticaAsiento(ByVal data As DocumentoAsientoContable, ByVal services As ServiceProvider)

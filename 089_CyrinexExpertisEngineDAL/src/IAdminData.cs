@@ -18,6 +18,7 @@ namespace Cyrinex.Expertis.Engine.DAL
         DataTable = ExecuteReader,
         XmlReader = ExecuteXmlReader,
         FillDataTable = ExecuteReader,
+        DataSet = ExecuteReader,
         Execute = ExecuteNonQuery
     }
     /// <summary>

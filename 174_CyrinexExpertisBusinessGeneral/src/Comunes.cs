@@ -116,6 +116,14 @@ namespace Cyrinex.Expertis.Business.General
         [Task]
         public static void MarcarComoEliminado(DataRow data, ServiceProvider services)
         {
+            // Inside a delete process it tells BusinessHelper.Delete that the process deleted the row
+            // itself, so the row is not deleted again; the row stays readable for the tasks after it.
+            DeleteProcessContext context = null;
+            if (services != null && services.TryGetValue<DeleteProcessContext>(out context))
+            {
+                context.Deleted = true;
+                return;
+            }
             if (data.RowState == DataRowState.Detached) return;
             if (data.RowState != DataRowState.Deleted) data.Delete();
             data.AcceptChanges();

@@ -91,8 +91,8 @@ Partial Public Class OfertaComercialCabecera
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ValidarDocumento)
         ' Update tasks run in the order registered. Defaults and state are filled before
         ' ValidarDocumento. Line flags are set before the line-origin passes, which may reset
-        ' them. Totals are summed after every line has been normalised, then the document is
-        ' saved, and the opportunity is synced last.
+        ' them. Totals are summed after every line has been normalised, the opportunity is synced
+        ' while the header still shows what changed, and the document is saved last.
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ActualizarPropiedades)
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ActualizarCambioMoneda)
         ' The four line-origin passes keep exactly one origin per line, and their order sets
@@ -103,8 +103,8 @@ Partial Public Class OfertaComercialCabecera
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ActualizarLineasPresupuesto)
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ActualizarLineasPresupuestoArticulo)
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ActualizarImporteDetalle)
-        updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf Comunes.UpdateDocument)
         updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf ActualizarOportunidad)
+        updateProcess.AddTask(Of DocumentoOfertaComercial)(AddressOf Comunes.UpdateDocument)
     End Sub
 
     <Task()> Public Shared Function CrearDocumento(ByVal data As Engine.BE.UpdatePackage, ByVal services As Engine.BE.BusinessProcesses.ServiceProvider) As DocumentoOfertaComercial
@@ -312,7 +312,7 @@ Partial Public Class OfertaComercialCabecera
                     ' The Precio rule is re-run only for lines with a recognised origin. Lines
                     ' of any other origin keep the converted price as it is.
                     Select Case origen
-                        Case OfertaComercialDetalle.OrigenDetalle.Tipo, OfertaComercialDetalle.OrigenDetalle.Tarifa, OfertaComercialDetalle.OrigenDetalle.Presupuesto, OfertaComercialDetalle.OrigenDetalle.Articulo
+                        Case OfertaComercialDetalle.OrigenDetalle.Descuentos, OfertaComercialDetalle.OrigenDetalle.Tarifas, OfertaComercialDetalle.OrigenDetalle.Presupuestos, OfertaComercialDetalle.OrigenDetalle.Articulos
                             oDetalle.ApplyBusinessRule("Precio", row("Precio"), row, contextProperties)
                     End Select
                 Next
@@ -2134,7 +2134,7 @@ Partial Public Class OfertaComercialCabecera
                     ApplicationService.GenerateError("La Oferta ya tiene asignado un Proyecto. Revise sus datos en la pestaña de seguimiento.")
                 End If
 
-                Dim oObraCabecera As New Obra.ObraCabecera
+                Dim oObraCabecera As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraCabecera")
                 Dim dtObraCabecera As DataTable = oObraCabecera.AddNewForm()
                 ' The counter is cleared and the project number is set explicitly below.
                 dtObraCabecera.Rows(0)("IDContador") = DBNull.Value
@@ -2170,9 +2170,9 @@ Partial Public Class OfertaComercialCabecera
                 ' final client, currency and centre.
                 Dim contextobra As New BusinessData(dtObraCabecera.Rows(0))
 
-                Dim oObraTrabajo As New ObraTrabajo
+                Dim oObraTrabajo As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraTrabajo")
                 Dim dtObraTrabajo As DataTable = oObraTrabajo.AddNew()
-                Dim oObraMaterial As New ObraMaterial
+                Dim oObraMaterial As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraMaterial")
                 Dim dtObraMaterial As DataTable = oObraMaterial.AddNew()
 
 

@@ -234,7 +234,7 @@ Partial Public Class OfertaComercialDetalle
     End Sub
 
     <Task()> Public Shared Sub ValidarConceptoObligatorio(ByVal data As DataRow, ByVal services As ServiceProvider)
-        Dim params As New General.Parametro
+        Dim params As New Business.General.Parametro
         Dim bParamConceptosOfertasComerciales As Boolean
 
         bParamConceptosOfertasComerciales = params.GestionDeConceptosEnOfertasComerciales()
@@ -257,7 +257,7 @@ Partial Public Class OfertaComercialDetalle
         If Length(data("IDArticulo")) > 0 Then
             ' Detail rows do not hold the customer, so it is read from the offer header. It is
             ' passed in the rule context, the same place interactive edits supply it.
-            cabInfo = services.GetService(Of General.EntityInfoCache(Of OfertaComercialCabeceraInfo)).GetEntity(data("IDOfertaComercial"))
+            cabInfo = services.GetService(Of Business.General.EntityInfoCache(Of OfertaComercialCabeceraInfo)).GetEntity(data("IDOfertaComercial"))
 
             Dim br As New Cyrinex.Expertis.Engine.BE.BusinessRuleData
             br.Current = New DataRowPropertyAccessor(data)
@@ -412,7 +412,7 @@ Partial Public Class OfertaComercialDetalle
         Dim artInfo As ArticuloInfo
         Dim propInfo As ProveedorInfo
 
-        artInfo = services.GetService(Of General.EntityInfoCache(Of ArticuloInfo)).GetEntity(data.Value)
+        artInfo = services.GetService(Of Business.General.EntityInfoCache(Of ArticuloInfo)).GetEntity(data.Value)
 
         ' An unknown article leaves every field except the ID untouched.
         If Not artInfo.IDArticulo Is Nothing Then
@@ -448,7 +448,7 @@ Partial Public Class OfertaComercialDetalle
 
                 'Calcular moneda del proveedor
                 If Length(data.Current("IDProveedor")) > 0 Then
-                    propInfo = services.GetService(Of General.EntityInfoCache(Of ProveedorInfo)).GetEntity(data.Current("IDProveedor"))
+                    propInfo = services.GetService(Of Business.General.EntityInfoCache(Of ProveedorInfo)).GetEntity(data.Current("IDProveedor"))
                     data.Current("IDMonedaProveedor") = propInfo.IDMoneda
                 End If
 
@@ -488,7 +488,7 @@ Partial Public Class OfertaComercialDetalle
         ' When no customer reference description exists, the article's description in the
         ' customer's language is used.
         If Length(data.Current("DescRefCliente")) = 0 AndAlso Length(data.Context("IDCliente")) > 0 Then
-            Dim clienteInfo As ClienteInfo = services.GetService(Of General.EntityInfoCache(Of ClienteInfo)).GetEntity(data.Context("IDCliente") & String.Empty)
+            Dim clienteInfo As ClienteInfo = services.GetService(Of Business.General.EntityInfoCache(Of ClienteInfo)).GetEntity(data.Context("IDCliente") & String.Empty)
 
             If Length(clienteInfo.Idioma) > 0 Then
                 Dim dtArticuloIdioma As DataTable = New ArticuloIdioma().SelOnPrimaryKey(data.Current("IDArticulo"), clienteInfo.Idioma)
@@ -510,9 +510,9 @@ Partial Public Class OfertaComercialDetalle
 
         If Length(data.Value) > 0 Then
 
-            artIfo = services.GetService(Of General.EntityInfoCache(Of ArticuloInfo)).GetEntity(data.Current("IDArticulo"))
+            artIfo = services.GetService(Of Business.General.EntityInfoCache(Of ArticuloInfo)).GetEntity(data.Current("IDArticulo"))
 
-            artPrvInfo = services.GetService(Of General.EntityInfoCache(Of ArticuloProveedorInfo)).GetEntity(data.Current("IDProveedor"), data.Current("IDArticulo"))
+            artPrvInfo = services.GetService(Of Business.General.EntityInfoCache(Of ArticuloProveedorInfo)).GetEntity(data.Current("IDProveedor"), data.Current("IDArticulo"))
 
             'calculamos el factor de conversión desde la unidad de la ud. de venta a la ud. de uso, por ahora bidireccional
             UdConv = New ArticuloUnidadAB.DatosFactorConversion(data.Current("IDArticulo"), data.Value, Nz(data.Current("IDUDVenta"), artIfo.IDUDInterna), True)
@@ -575,7 +575,7 @@ Partial Public Class OfertaComercialDetalle
                     If Length(data.Current("IDProveedor")) = 0 Then 'Obtener Coste Unitario a partir de la Tarifa de Compra
 
                         If Length(data.Context("IDMoneda")) > 0 Then
-                            monedaInterna = New General.Parametro().MonedaInternaA
+                            monedaInterna = New Business.General.Parametro().MonedaInternaA
                             If monedaInterna <> data.Context("IDMoneda") Then
                                 bo = New BusinessData
                                 bo("CosteUnitario") = data.Current("CosteUnitario")
@@ -640,7 +640,7 @@ Partial Public Class OfertaComercialDetalle
         data.Current(data.ColumnName) = data.Value
 
         If Length(data.Current("IDProveedor")) > 0 Then
-            propInfo = services.GetService(Of General.EntityInfoCache(Of ProveedorInfo)).GetEntity(data.Current("IDProveedor"))
+            propInfo = services.GetService(Of Business.General.EntityInfoCache(Of ProveedorInfo)).GetEntity(data.Current("IDProveedor"))
 
             'Calcular moneda del proveedor
             data.Current("IDMonedaProveedor") = propInfo.IDMoneda
@@ -949,7 +949,7 @@ Partial Public Class OfertaComercialDetalle
                 dtOperaciones = entOpe.Filter(New NumberFilterItem("IDPresupuesto", Fila("IDPresupuesto")))
                 If Not dtOperaciones Is Nothing AndAlso dtOperaciones.Rows.Count > 0 Then
                     ' Actualizar Precio Horario de las operaciones
-                    Dim param As New General.Parametro
+                    Dim param As New Business.General.Parametro
                     Dim OperacionRecuperacionPorDefecto As String = param.OperacionRecuperacionPorDefecto
                     For Each operac As DataRow In dtOperaciones.Rows
                         ' Only the operation matching the default recovery operation parameter
@@ -1023,7 +1023,7 @@ Partial Public Class OfertaComercialDetalle
                 Dim DtVarios As DataTable = entVar.Filter(New NumberFilterItem("IDPresupuesto", Fila("IDPresupuesto")))
                 If Not DtVarios Is Nothing AndAlso DtVarios.Rows.Count > 0 Then
                     ' Actualizar Coste de un Varios
-                    Dim param As New General.Parametro
+                    Dim param As New Business.General.Parametro
                     Dim VariosProgramado As String = param.VariosProy
                     For Each varios As DataRow In DtVarios.Rows
                         ' Only the misc entry matching the VariosProy parameter receives the

@@ -1,9 +1,9 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Business.BusinessEnum
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Business.BusinessEnum
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 
 ''' <summary>
 ''' Entry header for posting returned receipts, with the bank, commission, VAT factor and totals.

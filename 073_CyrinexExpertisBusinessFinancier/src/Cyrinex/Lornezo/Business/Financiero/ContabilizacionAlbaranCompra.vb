@@ -2,20 +2,19 @@ Option Compare Text
 
 Imports Cyrinex.Expertis.Business.Financiero
 Imports System.Collections.Generic
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.Financiero
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.General.Comunes
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Business.Financiero.ContabilizacionAlbaran
-Imports Cyrinex.Lornezo.Business.General.DescontabilizacionGeneral
-Imports Cyrinex.Lornezo.Business.Financiero.DiarioContable
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.General.Comunes
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Business.Financiero.ContabilizacionAlbaran
+Imports Cyrinex.Expertis.Business.General.DescontabilizacionGeneral
+Imports Cyrinex.Expertis.Business.Financiero.DiarioContable
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
     Public Class ContabilizacionAlbaranCompra
         ''' <summary>
         ''' The whole unposting runs in one transaction. The status returned by the inner task is

@@ -1,15 +1,15 @@
 Option Compare Text
 
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.General.Comunes
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Business.General
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.General.Comunes
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Business.General
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 ''' <summary>
 ''' Reverses the postings of stock movement lines and recalculates their posted state.
 ''' </summary>

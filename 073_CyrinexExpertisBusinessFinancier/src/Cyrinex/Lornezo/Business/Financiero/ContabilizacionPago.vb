@@ -1,13 +1,13 @@
 Option Compare Text
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.General.Comunes
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.General.Comunes
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
   Public Class ContabilizacionPago
 
 #Region " Proceso de Descontabilización "

@@ -1,8 +1,8 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.BusinessEnum
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
     ''' <summary>
     ''' When True and multiple ledgers are enabled, one rejected entry also rejects the same
     ''' document's entries in other years.

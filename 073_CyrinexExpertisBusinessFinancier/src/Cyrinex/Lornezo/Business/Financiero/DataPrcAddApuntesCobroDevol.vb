@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.Negocio
+Imports Cyrinex.Expertis.Business.Negocio
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 
 ''' <summary>
 ''' Lines and analytics to add for a returned receipt, plus the option to create an invoice from

@@ -1,5 +1,5 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
     ''' <summary>
     ''' IDLineaAlbaran starts empty. Both constructors replace it with the given array, which may be
     ''' Nothing.

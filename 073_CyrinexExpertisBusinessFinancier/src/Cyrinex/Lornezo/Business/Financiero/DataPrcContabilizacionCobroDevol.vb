@@ -1,5 +1,5 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 
 <Serializable()> _
 Public Class DataPrcContabilizacionCobroDevol

@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.BusinessEnum
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
     ''' <summary>
     ''' The constructor replaces the empty IDLineaAlbaran default with the caller's array, even when
     ''' that array is Nothing.

@@ -1,8 +1,8 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.Negocio
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.Negocio
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 
 ''' <summary>
 ''' Simulation input for returned receipts.

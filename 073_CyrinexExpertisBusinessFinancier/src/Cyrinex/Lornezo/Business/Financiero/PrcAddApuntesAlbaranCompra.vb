@@ -1,14 +1,14 @@
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.General.Comunes
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.General.Comunes
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
     ''' <summary>
     ''' Wraps PrcAddApuntesAlbaran. It shares parameters and result through services, opens the
     ''' transaction, then updates the lines of entries that posted correctly.

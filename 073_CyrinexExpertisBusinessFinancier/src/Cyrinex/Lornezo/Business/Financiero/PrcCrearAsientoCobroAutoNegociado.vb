@@ -1,12 +1,12 @@
 Option Compare Text
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.General
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.General
 
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 
 ''' <summary>
 ''' Builds the automatic entry for collecting negotiated remittances. The tasks run in order, so the

@@ -1,15 +1,15 @@
 Option Compare Text
 
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Business.Negocio
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Business.Negocio
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 ''' <summary>
 ''' Builds the journal entry for leasing payments: each item adds up to four lines, and the interest
 ''' line can also get a cost-centre breakdown.
@@ -188,7 +188,7 @@ Public Class PrcCrearAsientoLeasing
     ''' Copies the cost-centre split of a leasing payment into dtAnalitica for one line.
     ''' </summary>
     <Task()> Public Shared Sub CrearAnalitica(ByVal data As ProcesoContabilizacion.DataCrearApunteEnDocumento, ByVal services As ServiceProvider)
-        Dim par As ParametroAnalitica = services.GetService(Of Cyrinex.Lornezo.Business.General.ParametroAnalitica)()
+        Dim par As ParametroAnalitica = services.GetService(Of Cyrinex.Expertis.Business.General.ParametroAnalitica)()
 
         If Not par.AplicarAnalitica Then Exit Sub
 

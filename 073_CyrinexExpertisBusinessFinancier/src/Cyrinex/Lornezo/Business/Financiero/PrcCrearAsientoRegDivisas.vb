@@ -2,16 +2,15 @@ Option Compare Text
 Option Explicit On
 
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Business.Financiero
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine.Global
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Engine.Global
 
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
 
     Public Class PrcCrearAsientoRegDivisas
         Inherits Engine.BE.BusinessProcesses.Process(Of AsientoCab)

@@ -2,13 +2,13 @@ Option Compare Text
 Option Explicit On
 
 Imports Cyrinex.Expertis.Business.Financiero
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Engine.Global
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Engine.Global
 
-Namespace Global.Cyrinex.Lornezo.Business.Financiero
+Namespace Global.Cyrinex.Expertis.Business.Financiero
     ''' <summary>
     ''' Header for remittance entries, carrying the bank accounts, document and amounts used to
     ''' build the bank lines.
@@ -61,7 +61,7 @@ Namespace Global.Cyrinex.Lornezo.Business.Financiero
         Inherits DataPrcContabilizacion
 
         Public IdRemesa As Integer
-        Public TipoRemesa As Cyrinex.Lornezo.Business.BusinessEnum.enumTipoRemesa
+        Public TipoRemesa As Cyrinex.Expertis.Business.BusinessEnum.enumTipoRemesa
         Public IDBancoPropio As String
         Public FechaValor As Date?
         Public Anticipo As Boolean

@@ -1,0 +1,114 @@
+-- 073 Financiero: the entities of the accounting business objects (Business.Financiero) on their
+-- tables (db/app/schema/50_073_Financiero.sql and 33_commonclasses_finance.sql), and the entities of
+-- the Negocio classes the postings read (collections, payments, remittances, states, groupings,
+-- invoice types, banks, article analytics, stock closings). 073 has no screens: its programs
+-- belong to the accounting screen parts.
+
+SELECT standin.seed_entity('EjercicioContable', 'tbMaestroEjercicio', 'Cyrinex.Expertis.Business.Financiero.EjercicioContable',
+                           'Expertis.Business.Financiero', 'DescEjercicio', '{IDEjercicio}', '{DescEjercicio,FechaDesde,FechaHasta}');
+SELECT standin.seed_entity('Cierre', 'tbMaestroCierre', 'Cyrinex.Expertis.Business.Financiero.Cierre',
+                           'Expertis.Business.Financiero', 'DescMesCierre', '{IDEjercicio,IDMesCierre}', '{DescMesCierre,FechaDesde,FechaHasta}');
+SELECT standin.seed_entity('PlanContable', 'tbPlanContable', 'Cyrinex.Expertis.Business.Financiero.PlanContable',
+                           'Expertis.Business.Financiero', 'DescCContable', '{IDEjercicio,IDCContable}', '{DescCContable}');
+SELECT standin.seed_entity('PlanContableAnalitico', 'tbPlanContableAnalitica', 'Cyrinex.Expertis.Business.Financiero.PlanContableAnalitico',
+                           'Expertis.Business.Financiero', NULL, '{IDEjercicio,IDCContable,IDCentroCoste}', '{Porcentaje}');
+SELECT standin.seed_entity('DiarioContable', 'tbDiarioContable', 'Cyrinex.Expertis.Business.Financiero.DiarioContable',
+                           'Expertis.Business.Financiero', 'DescApunte', '{IDApunte}', '{IDEjercicio,NAsiento,FechaApunte,IDCContable,DescApunte}');
+SELECT standin.seed_entity('DiarioContableCentro', 'tbDiarioContableCentro', 'Cyrinex.Expertis.Business.Financiero.DiarioContableCentro',
+                           'Expertis.Business.Financiero', NULL, '{IDApunte,IDCentroCoste}', '{Porcentaje,ImporteA}');
+SELECT standin.seed_entity('DiarioContableProvisional', 'tbDiarioContableProvisional', 'Cyrinex.Expertis.Business.Financiero.DiarioContableProvisional',
+                           'Expertis.Business.Financiero', 'DescApunte', '{IDApunte}', '{IDEjercicio,NAsiento,FechaApunte,IDCContable}');
+SELECT standin.seed_entity('PlantillaContabilizacion', 'tbPlantillaContabilizacion', 'Cyrinex.Expertis.Business.Financiero.PlantillaContabilizacion',
+                           'Expertis.Business.Financiero', 'DescApunte', '{IDPlantilla,Tipo,IDMetodo}', '{IDCContable,DH,DescApunte,Seleccion}');
+SELECT standin.seed_entity('AsientoPredeter', 'tbMaestroAsientoPredeter', 'Cyrinex.Expertis.Business.Financiero.AsientoPredeter',
+                           'Expertis.Business.Financiero', 'DescTipoAsiento', '{IDTipoAsiento}', '{DescTipoAsiento}');
+SELECT standin.seed_entity('AsientoPredeterLinea', 'tbMaestroAsientoPredeterLinea', 'Cyrinex.Expertis.Business.Financiero.AsientoPredeterLinea',
+                           'Expertis.Business.Financiero', 'DescApunte', '{IDLinea}', '{IDTipoAsiento,IDCContable,DescApunte}');
+SELECT standin.seed_entity('AsientoPredeterAnalitica', 'tbMaestroAsientoPredeterAnalitica', 'Cyrinex.Expertis.Business.Financiero.AsientoPredeterAnalitica',
+                           'Expertis.Business.Financiero', NULL, '{IDLinea,IDCentroCoste}', '{Porcentaje,Importe}');
+SELECT standin.seed_entity('AnaliticaNivel1', 'tbAnaliticaNivel1', 'Cyrinex.Expertis.Business.Financiero.AnaliticaNivel1',
+                           'Expertis.Business.Financiero', 'DescAnalitica1', '{IDAnalitica1}', '{DescAnalitica1}');
+SELECT standin.seed_entity('AnaliticaNivel2', 'tbAnaliticaNivel2', 'Cyrinex.Expertis.Business.Financiero.AnaliticaNivel2',
+                           'Expertis.Business.Financiero', 'DescAnalitica2', '{IDAnalitica2}', '{DescAnalitica2}');
+SELECT standin.seed_entity('AnaliticaNivel3', 'tbAnaliticaNivel3', 'Cyrinex.Expertis.Business.Financiero.AnaliticaNivel3',
+                           'Expertis.Business.Financiero', 'DescAnalitica3', '{IDAnalitica3}', '{DescAnalitica3}');
+SELECT standin.seed_entity('AnaliticaNivel4', 'tbAnaliticaNivel4', 'Cyrinex.Expertis.Business.Financiero.AnaliticaNivel4',
+                           'Expertis.Business.Financiero', 'DescAnalitica4', '{IDAnalitica4}', '{DescAnalitica4}');
+SELECT standin.seed_entity('AnaliticaNivel5', 'tbAnaliticaNivel5', 'Cyrinex.Expertis.Business.Financiero.AnaliticaNivel5',
+                           'Expertis.Business.Financiero', 'DescAnalitica5', '{IDAnalitica5}', '{DescAnalitica5}');
+SELECT standin.seed_entity('AnaliticaR12', 'tbAnaliticaR12', 'Cyrinex.Expertis.Business.Financiero.AnaliticaR12',
+                           'Expertis.Business.Financiero', NULL, '{IDAnalitica1,IDAnalitica2}', '{}');
+SELECT standin.seed_entity('AnaliticaR23', 'tbAnaliticaR23', 'Cyrinex.Expertis.Business.Financiero.AnaliticaR23',
+                           'Expertis.Business.Financiero', NULL, '{IDAnalitica2,IDAnalitica3}', '{}');
+SELECT standin.seed_entity('AnaliticaR34', 'tbAnaliticaR34', 'Cyrinex.Expertis.Business.Financiero.AnaliticaR34',
+                           'Expertis.Business.Financiero', NULL, '{IDAnalitica3,IDAnalitica4}', '{}');
+SELECT standin.seed_entity('AnaliticaR45', 'tbAnaliticaR45', 'Cyrinex.Expertis.Business.Financiero.AnaliticaR45',
+                           'Expertis.Business.Financiero', NULL, '{IDAnalitica4,IDAnalitica5}', '{}');
+SELECT standin.seed_entity('CuentaPresupuestaria', 'tbCuentaPresupuestaria', 'Cyrinex.Expertis.Business.Financiero.CuentaPresupuestaria',
+                           'Expertis.Business.Financiero', NULL, '{IDPresupuesto}', '{IDEjercicio,IDCContable,IDPeriodo}');
+SELECT standin.seed_entity('PresupuestoAnaliticoCont', 'tbPresupuestoAnaliticoCont', 'Cyrinex.Expertis.Business.Financiero.PresupuestoAnaliticoCont',
+                           'Expertis.Business.Financiero', NULL, '{IDPresupuesto}', '{IDEjercicio,IDCContable,IDCentroCoste,IDPeriodo}');
+SELECT standin.seed_entity('TipoBalance', 'tbTipoBalance', 'Cyrinex.Expertis.Business.Financiero.TipoBalance',
+                           'Expertis.Business.Financiero', 'DescInforme', '{IDInforme}', '{DescInforme}');
+SELECT standin.seed_entity('PlantillaBalanceInforme', 'tbPlantillaBalanceInforme', 'Cyrinex.Expertis.Business.Financiero.PlantillaBalanceInforme',
+                           'Expertis.Business.Financiero', NULL, '{IDInforme,Secuencia}', '{IDCContable,Expresion}');
+SELECT standin.seed_entity('CambioPatrimonio', 'tbMaestroCambioPatrimonio', 'Cyrinex.Expertis.Business.Financiero.CambioPatrimonio',
+                           'Expertis.Business.Financiero', 'DescCambioPatrimonio', '{IDCambioPatrimonio}', '{DescCambioPatrimonio}');
+SELECT standin.seed_entity('CuentasPatrimonio', 'tbMaestroCuentasPatrimonio', 'Cyrinex.Expertis.Business.Financiero.CuentasPatrimonio',
+                           'Expertis.Business.Financiero', 'DescCuentaPatrimonio', '{IDCuentaPatrimonio}', '{DescCuentaPatrimonio}');
+SELECT standin.seed_entity('EstadoIngresoGasto', 'tbMaestroEstadoIngresoGasto', 'Cyrinex.Expertis.Business.Financiero.EstadoIngresoGasto',
+                           'Expertis.Business.Financiero', 'DescEstadoIngresoGasto', '{IDEstadoIngresoGasto}', '{DescEstadoIngresoGasto}');
+SELECT standin.seed_entity('RegularizacionExistencias', 'tbRegularizacionExistencias', 'Cyrinex.Expertis.Business.Financiero.RegularizacionExistencias',
+                           'Expertis.Business.Financiero', NULL, '{ID}', '{IDEjercicio,IDMesCierre,IDArticulo}');
+SELECT standin.seed_entity('Regularizacion8y9', 'tbRegularizacion8y9', 'Cyrinex.Expertis.Business.Financiero.Regularizacion8y9',
+                           'Expertis.Business.Financiero', NULL, '{IDEjercicio,IDCCOrigen}', '{IDCCDestino}');
+SELECT standin.seed_entity('CSB43Cabecera', 'tbCSB43Cabecera', 'Cyrinex.Expertis.Business.Financiero.CSB43Cabecera',
+                           'Expertis.Business.Financiero', 'NombreFichero', '{IDCSB43}', '{IDBancoPropio,FechaInicial,FechaFinal}');
+SELECT standin.seed_entity('CSB43Movimientos', 'tbCSB43Movimientos', 'Cyrinex.Expertis.Business.Financiero.CSB43Movimientos',
+                           'Expertis.Business.Financiero', NULL, '{IDMovimiento}', '{IDCSB43,FechaOperacion,Importe}');
+SELECT standin.seed_entity('CSB43ConceptoComun', 'tbCSB43ConceptoComun', 'Cyrinex.Expertis.Business.Financiero.CSB43ConceptoComun',
+                           'Expertis.Business.Financiero', 'DescConceptoComun', '{IDConceptoComun}', '{DescConceptoComun}');
+SELECT standin.seed_entity('CSB43ConceptoPropio', 'tbCSB43ConceptoPropio', 'Cyrinex.Expertis.Business.Financiero.CSB43ConceptoPropio',
+                           'Expertis.Business.Financiero', 'DescConceptoPropio', '{IDConceptoPropio}', '{DescConceptoPropio}');
+SELECT standin.seed_entity('CSB43BancoPropioConceptos', 'tbCSB43BancoPropioConceptos', 'Cyrinex.Expertis.Business.Financiero.CSB43BancoPropioConceptos',
+                           'Expertis.Business.Financiero', NULL, '{IDBancoPropio,IDConceptoComun,IDConceptoPropio}', '{CContable}');
+SELECT standin.seed_entity('AyudaConciliacionBancaria', 'tbAyudaConciliacionBancaria', 'Cyrinex.Expertis.Business.Financiero.AyudaConciliacionBancaria',
+                           'Expertis.Business.Financiero', NULL, '{ID}', '{IDEjercicio,IDCContable}');
+SELECT standin.seed_entity('Consolidacion', 'tbMaestroConsolidacion', 'Cyrinex.Expertis.Business.Financiero.Consolidacion',
+                           'Expertis.Business.Financiero', NULL, '{IDEjercicio,IDEmpresaConsolidacion}', '{IDEjercicioConsolidacion,Porcentaje}');
+SELECT standin.seed_entity('DiarioCaja', 'tbDiarioCaja', 'Cyrinex.Expertis.Business.Financiero.DiarioCaja',
+                           'Expertis.Business.Financiero', 'DescApunte', '{IDDiarioCaja}', '{FechaApunte,DescApunte,Importe}');
+SELECT standin.seed_entity('OficinaContable', 'tbOficinaContable', 'Cyrinex.Expertis.Business.Financiero.OficinaContable',
+                           'Expertis.Business.Financiero', 'DescOficinaContable', '{IDOficinaContable}', '{DescOficinaContable}');
+SELECT standin.seed_entity('OrganoGestor', 'tbOrganoGestor', 'Cyrinex.Expertis.Business.Financiero.OrganoGestor',
+                           'Expertis.Business.Financiero', 'DescOrganoGestor', '{IDOrganoGestor}', '{DescOrganoGestor}');
+SELECT standin.seed_entity('OrganoProponente', 'tbOrganoProponente', 'Cyrinex.Expertis.Business.Financiero.OrganoProponente',
+                           'Expertis.Business.Financiero', 'DescOrganoProponente', '{IDOrganoProponente}', '{DescOrganoProponente}');
+SELECT standin.seed_entity('UnidadTramitadora', 'tbUnidadTramitadora', 'Cyrinex.Expertis.Business.Financiero.UnidadTramitadora',
+                           'Expertis.Business.Financiero', 'DescUnidadTramitadora', '{IDUnidadTramitadora}', '{DescUnidadTramitadora}');
+SELECT standin.seed_entity('Cobro', 'tbCobro', 'Cyrinex.Expertis.Business.Negocio.Cobro',
+                           'Expertis.Business.Negocio', NULL, '{IDCobro}', '{IDFactura,FechaVencimiento,ImpVencimiento}');
+SELECT standin.seed_entity('Pago', 'tbPago', 'Cyrinex.Expertis.Business.Negocio.Pago',
+                           'Expertis.Business.Negocio', NULL, '{IDPago}', '{IDFactura,FechaVencimiento,ImpVencimiento}');
+SELECT standin.seed_entity('PagoPeriodico', 'tbPagoPeriodico', 'Cyrinex.Expertis.Business.Negocio.PagoPeriodico',
+                           'Expertis.Business.Negocio', 'DescPagoPeriodico', '{IDPagoPeriodico}', '{DescPagoPeriodico}');
+SELECT standin.seed_entity('EstadoCobro', 'tbMaestroEstadoCobro', 'Cyrinex.Expertis.Business.Negocio.EstadoCobro',
+                           'Expertis.Business.Negocio', 'DescEstado', '{IDEstado}', '{DescEstado}');
+SELECT standin.seed_entity('EstadoPago', 'tbMaestroEstadoPago', 'Cyrinex.Expertis.Business.Negocio.EstadoPago',
+                           'Expertis.Business.Negocio', 'DescEstado', '{IDEstado}', '{DescEstado}');
+SELECT standin.seed_entity('Agrupacion', 'tbMaestroAgrupacion', 'Cyrinex.Expertis.Business.Negocio.Agrupacion',
+                           'Expertis.Business.Negocio', 'DescAgrupacion', '{IDAgrupacion}', '{DescAgrupacion}');
+SELECT standin.seed_entity('TipoFactura', 'tbMaestroTipoFactura', 'Cyrinex.Expertis.Business.Negocio.TipoFactura',
+                           'Expertis.Business.Negocio', 'DescTipoFactura', '{IDTipoFactura}', '{DescTipoFactura}');
+SELECT standin.seed_entity('Remesa', 'tbRemesa', 'Cyrinex.Expertis.Business.Negocio.Remesa',
+                           'Expertis.Business.Negocio', NULL, '{IDRemesa}', '{FechaRemesa,IDBancoPropio}');
+SELECT standin.seed_entity('RemesaPago', 'tbRemesaPago', 'Cyrinex.Expertis.Business.Negocio.RemesaPago',
+                           'Expertis.Business.Negocio', NULL, '{IDRemesa}', '{FechaRemesa,IDBancoPropio}');
+SELECT standin.seed_entity('RemesaCobroFacturaCompra', 'tbRemesaCobroFacturaCompra', 'Cyrinex.Expertis.Business.Negocio.RemesaCobroFacturaCompra',
+                           'Expertis.Business.Negocio', NULL, '{IDRemesa,IDCobro}', '{IDFactura}');
+SELECT standin.seed_entity('Banco', 'tbMaestroBanco', 'Cyrinex.Expertis.Business.Negocio.Banco',
+                           'Expertis.Business.Negocio', 'DescBanco', '{IDBanco}', '{DescBanco}');
+SELECT standin.seed_entity('ArticuloAnalitica', 'tbArticuloAnalitica', 'Cyrinex.Expertis.Business.Negocio.ArticuloAnalitica',
+                           'Expertis.Business.Negocio', NULL, '{IDArticulo,IDCentroCoste}', '{Porcentaje}');
+SELECT standin.seed_entity('CierreInventario', 'tbCierreInventario', 'Cyrinex.Expertis.Business.Negocio.CierreInventario',
+                           'Expertis.Business.Negocio', NULL, '{IDCierre}', '{IDEjercicio,IDMesCierre,FechaCierre}');

@@ -1,0 +1,22 @@
+-- 196 Comercial: the entities of the commercial offers, whose tables are in
+-- db/app/schema/50_196_Comercial.sql, and those of Negocio they update or read (a customer's
+-- article prices with scales, tariffs and family discounts, article descriptions per language,
+-- cost budgets).
+SELECT standin.seed_entity('OfertaComercialCabecera', 'tbOfertaComercialCabecera', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialCabecera', 'Expertis.Business.Comercial', 'DescOfertaComercial', '{IDOfertaComercial}', '{NumOferta,RevOferta,DescOfertaComercial,IDCliente,FechaOferta}');
+SELECT standin.seed_entity('OfertaComercialLinea', 'tbOfertaComercialLinea', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialLinea', 'Expertis.Business.Comercial', 'DescConcepto', '{IDLineaOfertaComercial}', '{IDOfertaComercial,IDConcepto,DescConcepto}');
+SELECT standin.seed_entity('OfertaComercialConcepto', 'tbOfertaComercialConcepto', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialConcepto', 'Expertis.Business.Comercial', 'DescConceptoOferta', '{IDConceptoOferta}', '{DescConceptoOferta}');
+SELECT standin.seed_entity('OfertaComercialDetalle', 'tbOfertaComercialDetalle', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialDetalle', 'Expertis.Business.Comercial', 'DescDetalle', '{IDLineaOfertaDetalle}', '{IDOfertaComercial,IDArticulo,DescDetalle}');
+SELECT standin.seed_entity('OfertaComercialDetallePrecio', 'tbOfertaComercialDetallePrecio', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialDetallePrecio', 'Expertis.Business.Comercial', NULL, '{IDLineaOfertaDetallePrecio}', '{IDLineaOfertaDetalle,QDesde,Precio}');
+SELECT standin.seed_entity('OfertaComercialDocumento', 'tbOfertaComercialDocumento', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialDocumento', 'Expertis.Business.Comercial', 'DescDocumento', '{IDOfertaComercialDoc}', '{IDOfertaComercial,CodigoDocumento,DescDocumento}');
+SELECT standin.seed_entity('OfertaComercialEstado', 'tbOfertaComercialEstado', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialEstado', 'Expertis.Business.Comercial', 'DescEstado', '{IDEstado}', '{DescEstado}');
+SELECT standin.seed_entity('OfertaComercialTipo', 'tbOfertaComercialTipo', 'Cyrinex.Expertis.Business.Comercial.OfertaComercialTipo', 'Expertis.Business.Comercial', 'DescTipoOferta', '{IDTipoOfertaComercial}', '{DescTipoOferta}');
+SELECT standin.seed_entity('ArticuloClienteLinea', 'tbArticuloClienteLinea', 'Cyrinex.Expertis.Business.Negocio.ArticuloClienteLinea', 'Expertis.Business.Negocio', NULL, '{IDArticulo,IDCliente,QDesde}', '{Precio}');
+SELECT standin.seed_entity('ClienteTarifa', 'tbClienteTarifa', 'Cyrinex.Expertis.Business.Negocio.ClienteTarifa', 'Expertis.Business.Negocio', NULL, '{IDCliente,IDTarifa}', '{Orden}');
+SELECT standin.seed_entity('ClienteDescuentoFamilia', 'tbClienteDescuentoFamilia', 'Cyrinex.Expertis.Business.Negocio.ClienteDescuentoFamilia', 'Expertis.Business.Negocio', NULL, '{IDClienteFamilia}', '{IDCliente,IDTipo,IDFamilia}');
+SELECT standin.seed_entity('ArticuloIdioma', 'tbArticuloIdioma', 'Cyrinex.Expertis.Business.Negocio.ArticuloIdioma', 'Expertis.Business.Negocio', 'DescArticuloIdioma', '{IDArticulo,IDIdioma}', '{DescArticuloIdioma}');
+SELECT standin.seed_entity('PresupuestoCosteEstandar', 'tbPresupuestoCosteEstandar', 'Cyrinex.Expertis.Business.Negocio.PresupuestoCosteEstandar', 'Expertis.Business.Negocio', 'DescArticulo', '{IDPresupuesto}', '{NPresupuesto,IDArticulo,DescArticulo,PVPA}');
+SELECT standin.seed_entity('PresupuestoCosteOperacion', 'tbPresupuestoCosteOperacion', 'Cyrinex.Expertis.Business.Negocio.PresupuestoCosteOperacion', 'Expertis.Business.Negocio', 'DescOperacion', '{IDLineaOperacion}', '{IDPresupuesto,IDOperacion}');
+SELECT standin.seed_entity('PresupuestoCosteVarios', 'tbPresupuestoCosteVarios', 'Cyrinex.Expertis.Business.Negocio.PresupuestoCosteVarios', 'Expertis.Business.Negocio', 'DescVarios', '{IDLineaVarios}', '{IDPresupuesto,IDVarios}');
+SELECT standin.seed_entity('Tarifa', 'tbMaestroTarifa', 'Cyrinex.Expertis.Business.Negocio.Tarifa', 'Expertis.Business.Negocio', 'DescTarifa', '{IDTarifa}', '{DescTarifa,IDMoneda}');
+SELECT standin.seed_entity('TarifaArticulo', 'tbTarifaArticulo', 'Cyrinex.Expertis.Business.Negocio.TarifaArticulo', 'Expertis.Business.Negocio', NULL, '{IDTarifa,IDArticulo}', '{Precio}');
+SELECT standin.seed_entity('TarifaArticuloLinea', 'tbTarifaArticuloLinea', 'Cyrinex.Expertis.Business.Negocio.TarifaArticuloLinea', 'Expertis.Business.Negocio', NULL, '{IDTarifa,IDArticulo,QDesde}', '{Precio}');
