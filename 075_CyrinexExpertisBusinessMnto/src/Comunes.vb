@@ -8,6 +8,7 @@ Imports Cyrinex.Expertis.Business.General
 Imports Cyrinex.Expertis.Business.Negocio
 
 Public Class Comunes
+    Inherits Cyrinex.Expertis.Business.General.Comunes
 
 #Region " Prepare Data "
 

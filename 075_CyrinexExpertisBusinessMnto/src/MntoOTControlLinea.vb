@@ -83,7 +83,7 @@ Public Class MntoOTControlLinea
 
             ' A null result is accepted silently. Only an Error state raises, with a generic
             ' message when no detail was given.
-            If Not dataStocks Is Nothing AndAlso dataStocks.Estado = Lornezo.Business.Negocio.EstadoStock.Error Then
+            If Not dataStocks Is Nothing AndAlso dataStocks.Estado = Cyrinex.Expertis.Business.Negocio.EstadoStock.Error Then
                 Dim mensaje As String
                 If Length(dataStocks.Detalle) > 0 Then
                     mensaje = dataStocks.Detalle
@@ -168,7 +168,7 @@ Public Class MntoOTControlLinea
         data.Current(data.ColumnName) = data.Value
 
         ' The flag tells the operator step whether this is a contract line.
-        Dim dt As New Comunes.DataOperario(data.Current, data.Current("Tipo") = Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Contrata)
+        Dim dt As New Comunes.DataOperario(data.Current, data.Current("Tipo") = Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Contrata)
         ProcessServer.ExecuteTask(Of Comunes.DataOperario)(AddressOf Comunes.Operario, dt, services)
 
         ' The order is operator, trade, category, then the rate lookup and the recalculations.
@@ -361,7 +361,7 @@ Public Class MntoOTControlLinea
 
         ' Only material lines pick a default warehouse and price. The warehouse is set first
         ' because the price lookup reads IDAlmacen.
-        If data.Current("Tipo") = Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Material Then
+        If data.Current("Tipo") = Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Material Then
             ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf ArticuloAlmacen, data, services)
             ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf PrecioArticuloAlmacen, data, services)
         End If
@@ -432,17 +432,17 @@ Public Class MntoOTControlLinea
                 ' This is the quantity the entered unit price applies to. A line lacking the
                 ' needed column keeps 0 and so gets an ImporteVentaA of 0.
                 Select Case CType(data.Current("Tipo"), Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl)
-                    Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.MOD
+                    Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.MOD
                         If data.Current.ContainsKey("TiempoOperario") Then
                             dQ = Nz(data.Current("TiempoOperario"), 0)
                         End If
-                    Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
+                    Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
                         dQ = 1
-                    Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Material
+                    Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Material
                         If data.Current.ContainsKey("QConsumida") Then
                             dQ = Nz(data.Current("QConsumida"), 0)
                         End If
-                    Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
+                    Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
                         dQ = 1
                 End Select
 
@@ -503,7 +503,7 @@ Public Class MntoOTControlLinea
 
             ' This asks the stock process for the entry-movement price of the article in this
             ' warehouse on the line's date.
-            Dim dataPrecio As New Lornezo.Business.Negocio.ProcesoStocks.DataPrecioMovimiento(data.Current("IDArticulo"), data.Current("IDAlmacen"), data.Current("Fecha"), 1, Cyrinex.Expertis.Business.BusinessEnum.enumtpmTipoMovimiento.Entrada, 0)
+            Dim dataPrecio As New Cyrinex.Expertis.Business.Negocio.ProcesoStocks.DataPrecioMovimiento(data.Current("IDArticulo"), data.Current("IDAlmacen"), data.Current("Fecha"), 1, Cyrinex.Expertis.Business.BusinessEnum.enumtpmTipoMovimiento.Entrada, 0)
 
             Dim htData As Hashtable = ProcessServer.ExecuteTask(Of Cyrinex.Expertis.Business.Negocio.ProcesoStocks.DataPrecioMovimiento, Hashtable)(AddressOf Cyrinex.Expertis.Business.Negocio.ProcesoStocks.PrecioMovimiento, dataPrecio, services)
             ' A null result leaves PrecioMatA unchanged.
@@ -523,16 +523,16 @@ Public Class MntoOTControlLinea
         ' For MOD and Material the cost is a unit figure, but for Contrata it is the line total.
         ' So a contract's margin compares its sale price against the whole contract cost.
         Select Case CType(data.Current("Tipo"), Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.MOD
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.MOD
                 If data.Current.ContainsKey("TasaModA") Then dImporte = data.Current("TasaModA")
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
                 If data.Current.ContainsKey("TiempoOperario") Then dTiempo = Nz(data.Current("TiempoOperario"), 0)
                 If data.Current.ContainsKey("TasaModA") Then dImporte = data.Current("TasaModA") * dTiempo
                 If data.Current.ContainsKey("PrecioMatA") Then dImporte += Nz(data.Current("PrecioMatA"), 0)
                 If data.Current.ContainsKey("TasaOtrosA") Then dImporte += Nz(data.Current("TasaOtrosA"), 0)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Material
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Material
                 If data.Current.ContainsKey("PrecioMatA") Then dImporte = data.Current("PrecioMatA")
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
                 If data.Current.ContainsKey("TasaOtrosA") Then dImporte = data.Current("TasaOtrosA")
         End Select
 
@@ -556,22 +556,22 @@ Public Class MntoOTControlLinea
         ' hours for MOD and the consumed quantity for Material. For Contrata and Gasto it is 1,
         ' because their cost is already the whole line.
         Select Case CType(data.Current("Tipo"), Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.MOD
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.MOD
                 If data.Current.ContainsKey("TasaModA") Then dCosto = Nz(data.Current("TasaModA"), 0)
                 If data.Current.ContainsKey("TiempoOperario") Then dTmp = Nz(data.Current("TiempoOperario"), 0)
             ' A contract's cost is its hourly rate times the time, plus material and other costs,
             ' so the whole line is priced as one unit. Example: rate 30 × 4 hours + 50 + 10 gives
             ' 180.
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
                 If data.Current.ContainsKey("TiempoOperario") Then dQ = Nz(data.Current("TiempoOperario"), 0)
                 If data.Current.ContainsKey("TasaModA") Then dCosto = Nz(data.Current("TasaModA"), 0) * dQ
                 If data.Current.ContainsKey("PrecioMatA") Then dCosto += Nz(data.Current("PrecioMatA"), 0)
                 If data.Current.ContainsKey("TasaOtrosA") Then dCosto += Nz(data.Current("TasaOtrosA"), 0)
                 dTmp = 1
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Material
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Material
                 If data.Current.ContainsKey("PrecioMatA") Then dCosto = Nz(data.Current("PrecioMatA"), 0)
                 If data.Current.ContainsKey("QConsumida") Then dTmp = Nz(data.Current("QConsumida"), 0)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
                 If data.Current.ContainsKey("TasaOtrosA") Then dCosto = Nz(data.Current("TasaOtrosA"), 0)
                 dTmp = 1
         End Select
@@ -597,13 +597,13 @@ Public Class MntoOTControlLinea
     <Task()> Public Shared Sub RecalcularImportes(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         ' Line types outside these four leave ImporteA untouched.
         Select Case CType(data.Current("Tipo"), Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.MOD
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.MOD
                 ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf CalcularImporteMOD, data, services)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Contrata
                 ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf CalcularImporteContratas, data, services)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Gasto
                 ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf CalcularImporteGastos, data, services)
-            Case Lornezo.Business.BusinessEnum.enumOTTipoLineasControl.Material
+            Case Cyrinex.Expertis.Business.BusinessEnum.enumOTTipoLineasControl.Material
                 ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf CalcularImporteMateriales, data, services)
         End Select
     End Sub
