@@ -1073,7 +1073,7 @@ Partial Public Class ControlPresencia
         'Recalcula las entradas y salidas de los partes de los Operarios en el periodo indicado
         Dim dtPeriodos, dtEntrada As DataTable
 
-        If (Not data.FechaDesde = Nothing AndAlso Not data.FechaHasta = Nothing) Then
+        If (Not data.FechaDesde Is Nothing AndAlso Not data.FechaHasta Is Nothing) Then
 
             dtPeriodos = ProcessServer.ExecuteTask(Of DataGetDedicacion, DataTable)(AddressOf GetFechasOperario, data, services)
 

@@ -63,6 +63,7 @@ Partial Public Class Articulo
                 nuevo(campo) = DBNull.Value
             End If
         Next
+        art.Validate(dtNuevo)
         art.Update(dtNuevo)
 
         If info.Almacenes Then

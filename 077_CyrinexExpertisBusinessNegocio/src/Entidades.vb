@@ -273,7 +273,7 @@ Public Class AlbaranCompraLinea
     End Sub
 End Class
 
-Public Class AlbaranCompraLote
+Partial Public Class AlbaranCompraLote
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbAlbaranCompraLote"
     Public Sub New()

@@ -155,6 +155,10 @@ End Class
     Public IDArticulo As String
     Public IDCentroGestion As String
 
+    ''' <summary>An empty criterion, its article and management centre set by the caller.</summary>
+    Public Sub New()
+    End Sub
+
     Public Sub New(ByVal IDArticulo As String)
         Me.IDArticulo = IDArticulo
     End Sub

@@ -79,6 +79,12 @@ Public Enum EstadoStock
     ''' <summary>The maintenance lines' names: a line whose movement was made, and a failed one.</summary>
     ConMovimiento = Actualizado
     [Error] = Erroneo
+    ''' <summary>The project material lines' names: a movement made, and an article that keeps no stock.</summary>
+    Ok = Actualizado
+    Info = NoGestionadoStock
+    ''' <summary>The production reports' names: a movement made (which keeps its link), and an article that keeps no stock.</summary>
+    Lote = Actualizado
+    Materia = NoGestionadoStock
 End Enum
 
 ''' <summary>A stock movement asked of a warehouse by a document line, and how it ended.</summary>
@@ -91,6 +97,10 @@ End Enum
     Public Detalle As String
     ''' <summary>The stock history line (tbHistoricoMovimiento) the movement wrote, which its posting follows.</summary>
     Public IDLineaMovimiento As Integer
+    ''' <summary>The movement number its lines share, the quantity moved and, for an article with a second unit, the quantity in it.</summary>
+    Public NumeroMovimiento As Integer
+    Public CantidadMovimiento As Double
+    Public CantidadMovimiento2 As Nullable(Of Double)
 End Class
 
 ''' <summary>The delivery note parameters a run reads again and again, read once (a service of the run).</summary>

@@ -94,6 +94,7 @@ Partial Public Class ProcesoComercial
         Dim t As New DataTarifaComercial
         If Length(data.IDArticulo) = 0 Then Return t
         Dim art As ArticuloInfo = services.GetService(Of EntityInfoCache(Of ArticuloInfo))().GetEntity(data.IDArticulo)
+        t.IDUDVenta = art.IDUDVenta
 
         Dim cli As ClienteInfo = Nothing
         If Length(data.IDCliente) > 0 Then

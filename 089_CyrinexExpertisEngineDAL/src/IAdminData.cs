@@ -19,7 +19,9 @@ namespace Cyrinex.Expertis.Engine.DAL
         XmlReader = ExecuteXmlReader,
         FillDataTable = ExecuteReader,
         DataSet = ExecuteReader,
-        Execute = ExecuteNonQuery
+        Execute = ExecuteNonQuery,
+        // The production planner's name of the default mode, a statement that returns no rows.
+        Defaulted = ExecuteNonQuery
     }
     /// <summary>
     /// Database access contract. The Sys variants run against the system database; the others run

@@ -163,7 +163,7 @@ namespace Cyrinex.Expertis.Engine
 		/// <param name="operator">operador</param>
 		/// <param name="value">valor del ítem</param>
 		/// <remarks></remarks>
-		public virtual void Add(string fieldName, FilterOperator @operator, object value)
+		public virtual void Add(string fieldName, [System.Runtime.InteropServices.Optional, System.Runtime.InteropServices.DefaultParameterValue(FilterOperator.Equal)] FilterOperator @operator, object value)
 		{
 
 			// A null or DBNull value can only be checked for being null. Equal means "is null";

@@ -38,7 +38,9 @@ namespace Cyrinex.Expertis.Engine
         Minor = LessThan, SmallerThan = LessThan,
         LessEqual = LessThanOrEqual, LessEqualThan = LessThanOrEqual, LessOrEqualThan = LessThanOrEqual,
         LessThanEqual = LessThanOrEqual, LesserThanOrEqual = LessThanOrEqual, MinorOrEqual = LessThanOrEqual,
-        SmallerOrEqual = LessThanOrEqual, SmallerOrEqualThat = LessThanOrEqual, SmallerThanOrEqual = LessThanOrEqual
+        SmallerOrEqual = LessThanOrEqual, SmallerOrEqualThat = LessThanOrEqual, SmallerThanOrEqual = LessThanOrEqual,
+        // The rental deposits' names for a value above zero and for one at or below zero.
+        Positive = GreaterThan, NegativeIncludeZero = LessThanOrEqual
     }
     #endregion
 }

@@ -30,7 +30,9 @@ namespace Cyrinex.Expertis.Engine
         NumberList = Numeric,
         Automatic = 5,
         // ... and the item price updates StartByString for a text code.
-        StartByString = String
+        StartByString = String,
+        // ... and the projects ArrayString for a list of line ids given as an array.
+        ArrayString = Numeric
     }
     #endregion
 }

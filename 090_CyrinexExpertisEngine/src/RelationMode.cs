@@ -14,6 +14,8 @@ namespace Cyrinex.Expertis.Engine
         Off = NoRelation, OneToMany = NoRelation, Blocked = NoRelation, WithoutRelations = NoRelation,
         AccessDetails = NoRelation, Includes = NoRelation,
         // The item screens' grids linked to the record in the header.
-        Cabecera = ChildMode
+        Cabecera = ChildMode,
+        // The stock queries' result grids (CIMnto), filled by their own query, not on load.
+        Details = ChildMode
     }
 }

@@ -147,12 +147,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         RecuperarPrecioCoste
         RecuperarPrecioVenta
         AplicarMargen
+        ' The project price update's names: raising amounts, or setting margins.
+        IncrementoImportes = IncrementarDecrementarPrecio
+        IncrementoMargenes = AplicarMargen
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoActualizacion
         Corregir
         Eliminar
+        ' The project's material control lots: deleting a control line takes its exit movement out.
+        activar_mov = Eliminar
+        ' The production part's name: undoing (deleting) a movement.
+        actBorratMov = Eliminar
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -161,6 +168,23 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PrecioCosteRecalcularMargen
         PrecioVentaRecalcularMargen
         MargenRecalcularPrecioVenta
+        ' The project price update's names. What is raised: the cost (the sale follows), the cost alone,
+        ' the sale price, the margin; Importe raises the cost and clears the sale price so that the margin
+        ' gives it again; MargenBeneficio raises the sale amount over an unchanged cost; the awarded and
+        ' revised amounts of a budget follow the same split.
+        Coste = PrecioCosteRecalcularPrecioVenta
+        ImporteCoste = PrecioCosteRecalcularPrecioVenta
+        ImporteAdjudicado = PrecioCosteRecalcularPrecioVenta
+        costeSinRepercutir = PrecioCosteRecalcularMargen
+        precio = PrecioVentaRecalcularMargen
+        Venta = PrecioVentaRecalcularMargen
+        ImporteVenta = PrecioVentaRecalcularMargen
+        ImporteVentaRevision = PrecioVentaRecalcularMargen
+        Margen = MargenRecalcularPrecioVenta
+        ActualizacionPvP = MargenRecalcularPrecioVenta
+        Importe = 4
+        ImporteVentaAdjudicado = 4
+        MargenBeneficio = 5
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -233,6 +257,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ClienteProduccion = 0
         Cliente = 1
         Produccion = 2
+        ' The certifications' names: none chosen (copy nothing), and both client and production.
+        enCertNinguno = -1
+        Ambos = ClienteProduccion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -250,6 +277,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoCertificacionCabecera
         tccTrabajo
         tccCapitulo
+        ' A project certified by chapters.
+        PorCapitulos = tccCapitulo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -449,6 +478,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         APLICACION_VALES_TICKET_ALBARAN = 73
         Remesa = 4
         ReciboDevuelto = 9
+        ' The closing of a work order in the permanent inventory.
+        tcInvPermanenteStock_CierreOrdFabricacion = 71
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -578,6 +609,24 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumTFAMeses
         enumTFAMesesDiasLaborables
         enumTFAContador
+        ' The rental invoicing's names (tbObraMaterial/tbArticulo TipoFactAlquiler): not billed as a rental,
+        ' per natural day (the daily rental, the day's real quantity), per working day, per whole month, per
+        ' month of working days, per counter reading; Unitario bills one unit whatever the time, and the
+        ' fixed/variable daily types bill one unit a period and their counters' excess.
+        omTFASinAlquiler = enumTFASinAlquiler
+        NoFacturarAlquiler = enumTFASinAlquiler
+        PorDias = enumTFADiasNaturales
+        DiarioNatural = enumTFADiasNaturales
+        enumDiaAlquiler = enumTFADiasNaturales
+        CantidadDiaReal = enumTFADiasNaturales
+        PorDiasLaborables = enumTFADiasLaborables
+        PorMeses = enumTFAMeses
+        PorMesesDiasLaborables = enumTFAMesesDiasLaborables
+        Contadores = enumTFAContador
+        Unitario = 6
+        DiarioFijo = 7
+        DiarioVariable = 8
+        VariableFijo = 9
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -662,6 +711,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tltCapitulo
         tltPorcentajeConcepto
         tltTrabajoConcepto = 4
+        ' The project and budget rules' names: a budget (work) line, a cost (chapter) line, a
+        ' percentage surcharge line, a concept below its parent (whose quantity follows the parent's).
+        Presupuesto = tltTrabajo
+        Coste = tltCapitulo
+        Incremento = tltPorcentajeConcepto
+        Concepto = tltTrabajoConcepto
+        Importe_Nivel = tltTrabajoConcepto
+        Acumulador = tltTrabajoConcepto
+        BajarPrevisionesADirectivo = tltTrabajoConcepto
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -719,6 +777,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Salida = 34
         DevolucionAlmacen = 35
         DevolucionProveedor = 36
+        ' The production part's names: a work order's output (finished goods) and consumption, and the
+        ' two halves of a transfer between warehouses.
+        MovimientoProduccion = tmEntFabrica
+        MovimientoConsumo = tmSalFabrica
+        TransferenciaEntrada = tmEntTransferencia
+        TransferenciaSalida = tmSalTransferencia
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -735,6 +799,18 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpalquiler
         tpObraPromo
         Manual = tpObra
+        ' The project part's names: a project (a specific one, one from a budget, a type's model), a
+        ' rental, a real-estate promotion.
+        Obra = tpObra
+        enumTipoObraObra = tpObra
+        enumTipoEspecifico = tpObra
+        cMontaje = tpObra
+        Replanteable = tpObra
+        Alquiler = tpalquiler
+        enumTipoObraAlq = tpalquiler
+        omtmAlquiler = tpalquiler
+        toAlquiler = tpalquiler
+        Promocion = tpObraPromo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -954,6 +1030,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         aclNoFacturado
         aclFacturado = 2
         aclParcFacturado = 1
+        NoFacturado = aclNoFacturado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1008,6 +1085,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         avlParcFacturado
         avlFacturado
         NO = 0
+        ' A rental delivery line: still to be billed (its returns pending), or billed in full.
+        enumavlEstadoSinFacturarConduces = avlNoFacturado
+        enumavlEstadoCompletamenteFacturado = avlFacturado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1124,6 +1204,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cdDireccionFactura
         cdDireccionGiro
         Envio = cdDireccionEnvio
+        ' The shipping address under the names the projects and budgets use.
+        cdEnvio = cdDireccionEnvio
+        DireccionDeEnvio = cdDireccionEnvio
+        cdDireccionClienteEnvioObra = cdDireccionEnvio
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1138,6 +1222,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cpSemana
         cpMes
         cpAño
+        ' The progress periods' names: Semanal counts days (one period a day or per Periodo days).
+        Semanal = cpDia
+        Semana = cpSemana
+        Mensual = cpMes
+        Anual = cpAño
+        cpAnyo = cpAño
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1150,6 +1240,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cvLlaves
         cvAnulacion
         cvTrabajos
+        ' A cancellation, a maintenance fee (printed as a receipt), an amount retained of a unit.
+        cvtAnulacion = cvAnulacion
+        cvtMantenimiento = cvRecibo
+        Retenido = 6
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1186,6 +1280,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumfclMaterial
         enumfclGastos
         enumfclVarios
+        Material = enumfclMaterial
+        OtroGasto = enumfclGastos
+        Varios = enumfclVarios
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1229,6 +1326,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumgcFacturado
         ogcFacturado = 1
         ogcNoFacturado = 0
+        enumgcFacturado = ogcFacturado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1246,6 +1344,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         iaNegativo
         iaPositivo
         iaNoAfecta
+        ' A rental incident that takes from or adds to the invoice.
+        AfectaFactura_Restar = iaNegativo
+        AfectaFactura_Sumar = iaPositivo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1276,6 +1377,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         mcObra
         mcObraTrabajo
         mcObraPedidoClte
+        SinAgrupar = mcSinAgrupar
+        Cliente = mcCliente
+        Obra = mcObra
+        Trabajo = mcObraTrabajo
+        PedidoCliente = mcObraPedidoClte
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1304,6 +1410,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enummcFacturado
         omcFacturado = 1
         omcNoFacturado = 0
+        enummcFacturado = omcFacturado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1358,6 +1465,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ocProyectado
         ocComenzado
         ocTerminado
+        ' A project being drawn up (a draft, a model), and a closed one.
+        Presupuesto = ocProyectado
+        ocBorrador = ocProyectado
+        enumClosed = ocTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1420,6 +1531,23 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ofeIniciada
         ofeTerminada
         ofeOfAnulada
+        ' The production part's names (081): a new or planned order, then released, started, ended,
+        ' cancelled (0 to 5); an order left pending by a change of its route, reserved (its first report
+        ' not yet dated), revised, suspended, made, regularised and closed follow.
+        Planificada = ofePlanificada
+        Planificado = ofePlanificada
+        Programada = ofeProgramada
+        Lanzada = ofeLanzada
+        Iniciada = ofeIniciada
+        Terminada = ofeTerminada
+        Anulada = ofeOfAnulada
+        Pendiente = 6
+        Reservada = 7
+        Revisada = 8
+        Suspendida = 9
+        Fabricada = 10
+        Regularizada = 11
+        Cerrada = 12
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1444,6 +1572,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumofParametrosEntrada
         ofeUltimaOperacion = 1
         ofeOfCompleta = 2
+        ' The production part's names: finished goods enter with each report of the last operation
+        ' (1), or once the order is complete (2); an article with a second unit or serial numbers
+        ' enters only with its quantities defined (3).
+        EntradaPorParte = ofeUltimaOperacion
+        EntradaPorOF = ofeOfCompleta
+        ObligatorioDefinirCantidades = 3
+        pEntUnidUdFab = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1456,6 +1591,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ofsOperacionEstructura = 3
         ofsValeMaterial = 4
         ofsOfCompleta = 5
+        ' The production part's names: material leaves with the first operation, the last one, each
+        ' report, or the first operation of a complete order.
+        SalidaPrimeraOperacion = ofsPrimeraOperacion
+        SalidaUltimaOperacion = ofsUltimaOperacion
+        SalidaMaterialConParteControl = ofsOperacionEstructura
+        SalidaPrimeraOperacionConLoteCompleto = ofsOfCompleta
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1475,6 +1616,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ofoMantenimiento
         ofoPrograma
         ofoSolicitudTransferencia
+        ' The production part's names of a work order's origin: a sales order, the planning (MRP), a
+        ' project, maintenance, and (new) a commercial campaign, a consumption query, a direct order,
+        ' a budget.
+        ofPedido = ofoPedidoVenta
+        ofPreviaMRP = ofoExplosionOrden
+        ofObra = ofoObra
+        ofMantenimiento = ofoMantenimiento
+        ofCampaniaComercial = 8
+        ofConsultaConsumo = 9
+        ofDirecta = 10
+        ofPresupuesto = 11
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1490,6 +1642,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumogTipoFacturacion
         ogPorVencimientos = 1
         ogPorPartes
+        ' An expense billed against its delivery notes (by parts).
+        FacturarContraAlbaran = ogPorPartes
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1500,6 +1654,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omANoCalculoRiesgo = 1
         omACalculoRiesgoPorObra
         omACalculoRiesgoPorCliente
+        ' The rental invoicing's risk check: none, per client, per project (a job's project).
+        Desactivado = omANoCalculoRiesgo
+        PorOT = omACalculoRiesgoPorObra
+        Trabajo = omACalculoRiesgoPorObra
+        PorCliente = omACalculoRiesgoPorCliente
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1510,6 +1669,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omAPorVencimientos = 1
         omAPorExpedicion
         omAPorAlquiler
+        omTFAExpedicion = omAPorExpedicion
+        omTFAAlquiler = omAPorAlquiler
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1517,6 +1678,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omPendiente
         omServido
         omParcServido
+        ' A material line just entered (nothing served), consumed, in progress.
+        omIntroducido = omPendiente
+        omEstadoNoConsumido = omPendiente
+        omEstadoConsumido = omServido
+        omEstadoEnProceso = omParcServido
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1536,6 +1702,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omPorCantidad
         omPorVencimientos
         omPorExpedicion
+        ' Material billed as it is shipped (also a consignment once its job is accepted).
+        omExpedible = omPorExpedicion
+        Consignacion_Trabajo_Aceptado = omPorExpedicion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1544,12 +1713,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omcActualizado
         omcSinGestion
         omcParcActualizado
+        NoActualizado = omcNoActualizado
+        Actualizado = omcActualizado
+        NoGestionaStock = omcSinGestion
+        Parcial = omcParcActualizado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumomcTipoMaterial
         omcAlmacen
         omcPedidoCompra
+        omcMaterial = omcAlmacen
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1571,6 +1745,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumomodTipoFacturacion
         omodPorVencimientos = 1
         omodPorHoras
+        Hora = omodPorHoras
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1578,6 +1753,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         opcPresupuestado
         opcAceptado
         opcRechazado
+        ' A budget's states under the names the budget rules use.
+        Presupuesto = opcPresupuestado
+        EstadoPendiente = opcPresupuestado
+        EstadoAceptado = opcAceptado
+        ObraPresupCabeceraACEPTADO = opcAceptado
+        EstadoRechazado = opcRechazado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1586,6 +1767,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         oplReservado
         oplVendido
         oplVinculado
+        ' A promotion's unit free to sell, or held back.
+        oplDisponible = oplNoVendido
+        oplbloqueado = oplReservado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1597,6 +1781,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ottfSemana
         ottfMes
         ottfAño
+        cad_Dias = ottfDia
+        cad_Semana = ottfSemana
+        cad_Meses = ottfMes
+        cad_Years = ottfAño
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1635,6 +1823,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Minuto = ortMinutos
         Segundo = ortSegundos
         Unidades = 4
+        ' The production part's name of the day.
+        orDia = ortDias
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1643,6 +1833,14 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otPlanificado
         otComenzado
         otTerminado
+        ' A job's states under the names the project rules use: pending (an offer or order of a
+        ' rental), estimated (from a budget), in force (a model), executed.
+        Pendiente = otPendiente
+        EstadoPendiente = otPendiente
+        Oferta_Pedido = otPendiente
+        Estimado = otPlanificado
+        Vigente = otComenzado
+        Estado_Ejecutado = otTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1656,6 +1854,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumotFacturable
         otNoFacturable
         otFacturable
+        NoFacturable = otNoFacturable
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1667,6 +1866,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otfPorConceptos
         otfPorUdsObra
         otfPorAlquiler
+        ' A job's billing under the names the project rules use: not billed (nothing to bill), billed
+        ' through its criteria (concepts), a construction company's work units, a rental's prices and
+        ' material; against tasks and hours, billable by its own lines, and an amount worked out
+        ' automatically from the approved amounts.
+        SinFacturar = 0
+        enumotNoHayQueFacturar = 0
+        enumotImpDesdeCriterios = otfPorConceptos
+        GestionConstructora = otfPorUdsObra
+        PreciosYMaterialesAlquiler = otfPorAlquiler
+        Hora = 5
+        tfContraTareasHoras = 5
+        Facturable = 6
+        enumotImpAutomatico = 7
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1680,6 +1892,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otaPlanificada
         otaComenzada
         otaTerminada
+        ' A task not started (no state), pending, carried out.
+        sinEstado = otaPlanificada
+        Pendiente = otaPlanificada
+        Realizada = otaTerminada
+        Finalizada = otaTerminada
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1715,6 +1932,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otfMateriales
         otfOrdenesTrabajo
         otfAlbaranes
+        enumotfMOD = otfHorasMOD
+        enumotfGastos = otfGastos
+        enumotfAlquiler = otfAlquiler
+        enumotfMaterial = otfMateriales
+        enumotfTaller = otfOrdenesTrabajo
+        enumotfVentas = otfAlbaranes
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1733,6 +1956,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otpComenzado
         otpPlanificado
         otpTerminado
+        Terminado = otpTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1751,6 +1975,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ottfGasto
         ottfVarios
         ottfTrabajo
+        ' The line a billing entry comes from, under the entity names and the short names.
+        ObraMaterial = ottfMaterial
+        ObraMOD = ottfMod
+        ObraCentro = ottfCentro
+        ObraGasto = ottfGasto
+        ObraVarios = ottfVarios
+        ObraTrabajo = ottfTrabajo
+        enumMaterial = ottfMaterial
+        enumMOD = ottfMod
+        enumCentro = ottfCentro
+        enumGasto = ottfGasto
+        enummfVarios = ottfVarios
+        enumInterno = ottfTrabajo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1760,6 +1997,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumottfCriterioGeneracion
         ImporteTrabajo
         SobreUltimoImporteGenerado = 2
+        ' Put the job's amount in the due date, or what is left after the last one generated.
+        NoGenerarVtoFue = ImporteTrabajo
+        GenerarVtoPostCierre = SobreUltimoImporteGenerado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

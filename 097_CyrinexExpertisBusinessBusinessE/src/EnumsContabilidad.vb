@@ -230,6 +230,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         [True] = 1
         ' The item queries' name for either (no filter).
         Indiferente = NoInicializado
+        ' ... and the stock and shipment queries' names for it; their names for no and yes.
+        Todos = NoInicializado
+        All = NoInicializado
+        Ninguno = NoInicializado
+        Falso = No
+        Negativo = No
+        Positivo = Si
     End Enum
 
     ''' <summary>Situation of a collection (tbCobro.Situacion).</summary>

@@ -16,6 +16,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otaDtoGeneral
         otaDtoPorTipo
         otaDtoPorTipoFamilia
+        Condiciones = otaDtoGeneral
+        Tipo = otaDtoPorTipo
+        Familia = otaDtoPorTipoFamilia
     End Enum
 
     Public Enum otaTipoSeguros
@@ -23,6 +26,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otaSegArticulo
         otaSegPorTipo
         otaSegPorTipoFamilia
+        Condiciones = otaSegGeneral
+        Articulo = otaSegArticulo
+        Tipo = otaSegPorTipo
+        Familia = otaSegPorTipoFamilia
     End Enum
 
     Public Enum optaTipo
@@ -37,12 +44,21 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         otaPorcentajeSeguro
         otaTarifa
         otaExcesoContadores
+        ' The rental tariff lines' kinds under the names the tariff rules use.
+        Articulo = otaPrecioArticulo
+        Dtos = otaDescuentoPorFamilia
+        Seguros = otaPorcentajeSeguro
+        Tarifa = otaTarifa
+        ExcesosContadores = otaExcesoContadores
     End Enum
 
     Public Enum otaTipoCalcSeg
         Porcentaje
         ImporteFijo
         PrecioUdFactAlquiler
+        PorcentajeValor = Porcentaje
+        ValorFijo = ImporteFijo
+        ValorFactAlquiler = PrecioUdFactAlquiler
     End Enum
 
     Public Enum opccEstadoCivil
@@ -98,6 +114,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Segundos
         ' The operation screens' name for the hour.
         UDHora = Horas
+        ' The production part's names (one unit each, as the routes' time units).
+        Dia = Dias
+        Hora = Horas
+        Minuto = Minutos
+        Segundo = Segundos
+        odTMD = Dias
+        odTMH = Horas
+        odTMI = Minutos
+        odTMS = Segundos
     End Enum
 
     Public Enum enumplEstadoLinea
@@ -159,6 +184,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         pvlParcServido
         pvlServido
         pvlCerrado
+        ' The scheduler viewer's names: an order line still to serve, and one still a quote.
+        Pedido = pvlPedido
+        Presupuesto = 4
     End Enum
 
     Public Enum enumpvcEstado
@@ -215,6 +243,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumstkValoracionFIFO
         stkVFOrdenarPorFecha
         stkVFOrdenarPorMvto
+        ' The project price update's names: the entries ordered by date (the valued stock), or by
+        ' movement (the last entries).
+        ConValoracion = stkVFOrdenarPorFecha
+        SinValoracion = stkVFOrdenarPorMvto
     End Enum
 
     Public Enum enumtaValoracion
@@ -359,6 +391,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The route screens' names.
         Interna = trInterna
         Externa = trExterna
+        ' The production part's names: an operation done in house, one subcontracted, and a
+        ' machining operation, whose progress is what was sent (QEnviada).
+        trOperacion = trInterna
+        SubContratación = trExterna
+        Mecanizado = 2
     End Enum
 
     Public Enum enumtvcEstadoTransporte

@@ -74,7 +74,7 @@ namespace Cyrinex.Expertis.Business.General
         /// (with a new autonumeric first key column when asked). The package's entries for the entity
         /// are removed once merged.
         /// </summary>
-        protected DataTable MergeData(UpdatePackage updtCtx, string businessEntity, string[] primaryFields, string[] secondaryFields, bool autonumeric)
+        protected DataTable MergeData(UpdatePackage updtCtx, string businessEntity, string[] primaryFields, string[] secondaryFields, bool autonumeric = false)
         {
             BusinessHelper helper = BusinessHelper.CreateBusinessObject(businessEntity);
             DataTable dtResul;

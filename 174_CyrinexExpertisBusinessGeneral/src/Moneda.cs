@@ -12,7 +12,7 @@ namespace Cyrinex.Expertis.Business.General
     /// one (parameter MONINTA) and B, the second one (parameter MONINTB). Dated rates come from
     /// sp_DivisaCambio, like MonedaEntityInfo.
     /// </summary>
-    public class Moneda : BusinessHelper
+    public partial class Moneda : BusinessHelper
     {
         private const string cnEntidad = "tbMaestroMoneda";
 

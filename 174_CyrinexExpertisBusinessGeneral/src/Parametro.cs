@@ -12,7 +12,7 @@ namespace Cyrinex.Expertis.Business.General
     /// description and its value (Valor, kept as text). Each named member reads the parameter of
     /// its code; a missing row or an empty value gives the type's default (false, 0, "").
     /// </summary>
-    public class Parametro : BusinessHelper
+    public partial class Parametro : BusinessHelper
     {
         private const string cnEntidad = "tbParametro";
 

@@ -29,6 +29,8 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
         // ... and the accounting processes ContinueNextTask or DoNothing for a loop that goes on
         // with the next element.
         ContinueNextTask = NextLoop,
-        DoNothing = NextLoop
+        DoNothing = NextLoop,
+        // ... and the production processes Continue for a loop that goes on with the next element.
+        Continue = NextLoop
     }
 }

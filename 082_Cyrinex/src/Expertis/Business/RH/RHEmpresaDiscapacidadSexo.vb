@@ -112,8 +112,8 @@ Namespace Expertis.Business.RH
 
                 ' The sex filters are composed once and joined to each company and disability
                 ' filter. Rows whose Sexo is neither value are not counted.
-                lstrFiltroH = New FilterItem("Sexo", enumtfSexo.Hombre).Compose(New AdoFilterComposer)
-                lstrFiltroM = New FilterItem("Sexo", enumtfSexo.Mujer).Compose(New AdoFilterComposer)
+                lstrFiltroH = New FilterItem("Sexo", enumtfSexo.tfHombre).Compose(New AdoFilterComposer)
+                lstrFiltroM = New FilterItem("Sexo", enumtfSexo.tfMujer).Compose(New AdoFilterComposer)
 
                 If Not oDT Is Nothing AndAlso oDT.Rows.Count > 0 Then
                     ' Select() with no arguments returns every row, in one pass over all company

@@ -214,7 +214,7 @@ Public Class RHOperarioITDetalle
         ' AndAlso binds tighter than OrElse. A TipoParte of Nothing always looks up its type,
         ' overwriting any IDTipoParte given. Alta looks it up only when none was given, and other
         ' types keep the given id.
-        If data.TipoParte = enumRHTipoParte.Nothing OrElse data.TipoParte = enumRHTipoParte.Alta AndAlso Length(data.IDTipoParte) = 0 Then
+        If data.TipoParte = Nothing OrElse data.TipoParte = enumRHTipoParte.Alta AndAlso Length(data.IDTipoParte) = 0 Then
             data.IDTipoParte = ProcessServer.ExecuteTask(Of enumRHTipoParte, String)(AddressOf RHTipoParte.GetTipoParte, data.TipoParte, services)
         End If
         If Length(data.IDTipoParte) > 0 Then

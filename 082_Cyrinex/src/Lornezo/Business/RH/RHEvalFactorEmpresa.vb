@@ -2,11 +2,11 @@ Option Compare Text
 Option Strict Off
 Option Explicit On
 
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
 
-Namespace Lornezo.Business.RH
+Namespace Expertis.Business.RH
   ''' <summary>
   ''' Links a review factor to a company. Inserting a link copies the factor's values into that
   ''' company, and deleting one removes them.

@@ -2,13 +2,13 @@ Option Compare Text
 Option Strict Off
 Option Explicit On
 
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Business
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Business
 
-Namespace Lornezo.Business.RH
+Namespace Expertis.Business.RH
   ''' <summary>
   ''' Header of an employee review. NuevaEvaluacion also creates its rating lines from the company's
   ''' values.

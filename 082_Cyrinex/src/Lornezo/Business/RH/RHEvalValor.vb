@@ -2,12 +2,12 @@ Option Compare Text
 Option Strict Off
 Option Explicit On
 
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
 
-Namespace Lornezo.Business.RH
+Namespace Expertis.Business.RH
   ''' <summary>
   ''' A rating value belonging to a factor. Factor, description and order are required.
   ''' </summary>
