@@ -94,8 +94,11 @@ Public Class AdvSearch
 
     Friend ReadOnly Property NeededData(Optional ByVal Action As DataProviderActions = DataProviderActions.All) As RelatedData
         Get
-            ' This returns Nothing when the related data does not validate.
-            If mNeededData.Validate Then
+            ' This returns Nothing when the related data does not validate. A search box not bound
+            ' to a field of the record (a filter box of a query screen) has no data to read with
+            ' the form: its rows come from its own search, so it is not filled with the first row
+            ' of its entity.
+            If mNeededData.Validate AndAlso MyBase.DataBindings.Count > 0 Then
                 Return mNeededData
             End If
         End Get

@@ -144,6 +144,11 @@ Public Class BindingPropertyDescriptor : Inherits PropertyDescriptor
     Public Overrides Sub SetValue(ByVal component As Object, ByVal value As Object)
         Try
             If DirectCast(component, BindingRow).mDRV Is Nothing Then Return
+            ' Mono's bindings write the control's value back on every validation, also unchanged:
+            ' the value the row holds (an empty text for a null one) is not written again, so an
+            ' unedited record does not become modified.
+            Dim actual As Object = DirectCast(component, BindingRow).mDRV(Me.mColName)
+            If Object.Equals(actual, value) OrElse (actual Is DBNull.Value AndAlso (value Is Nothing OrElse Object.Equals(value, String.Empty))) Then Return
             DirectCast(component, BindingRow).mDRV(Me.mColName) = value
         Catch
         End Try
@@ -210,6 +215,8 @@ Friend Class BindingUtil
 
             'comparamos el valor del origen con el objeto seteado en el control
             If [Global].AreDifferents(originalValue, bindedValue) Then
+                ' .NET's EndCurrentEdit takes the control's new value into the record; Mono's does not.
+                bind.WriteValue()
                 bind.BindingManagerBase.EndCurrentEdit()
             End If
         End If

@@ -6,4 +6,12 @@ Public Enum CheckFieldType
     [DateTime]
     [Boolean]
     [Char]
+    ' Names the item update screens give their numeric entry column (new price, new order point,
+    ' number of labels).
+    ClientField = Numeric
+    Fix = Numeric
+    CheckBox = Numeric
+    DoubleType = Numeric
+    Campo = Numeric
+    Int = Numeric
 End Enum

@@ -697,6 +697,7 @@ Public Class FormBase
                 Try
                     If Not db Is Nothing Then
                         db.control.DataBindings.Add(db.binding)
+                        SeguirValorPendiente(db.binding)
                         ApplyFieldSecurity(db)
                     End If
 
@@ -865,6 +866,7 @@ Public Class FormBase
         Dim cm As BindingManagerBase = Me.BindingContext(Me)
 
         If Not cm Is Nothing Then
+            TomarValoresPendientes()
             cm.EndCurrentEdit()
             ' Ending the edit and refreshing the CurrencyManager makes bound controls show the
             ' values that the rules wrote into the row.
@@ -1026,7 +1028,7 @@ Public Class FormBase
     ''' <summary>
     ''' Se posiciona en el registro según la acción indicada
     ''' </summary>
-    Public Sub GotoRecord(ByVal action As DataProviderActions, Optional ByVal colFilterCirteria As IFilter = Nothing, Optional ByVal goToData As DataTable = Nothing)
+    Public Sub GotoRecord(Optional ByVal action As DataProviderActions = DataProviderActions.Navigate, Optional ByVal colFilterCirteria As IFilter = Nothing, Optional ByVal goToData As DataTable = Nothing)
         GotoRecord(action, colFilterCirteria, goToData, Nothing)
     End Sub
 
@@ -1337,6 +1339,8 @@ Public Class FormBase
         If endEdit Then
             ' Ending the current edit pushes values still held in bound controls into the
             ' table before the update data is sent.
+            ' (Under Mono the controls' values are taken first: see TomarValoresPendientes.)
+            TomarValoresPendientes()
             Me.BindingContext(Me).EndCurrentEdit()
         End If
 
@@ -2079,6 +2083,27 @@ Public Class FormBase
         If Not Me.DesignMode Then
             LoadDescriptorActions()
         End If
+
+        mLoaded = True
+        If mActivatedBeforeLoad Then
+            mActivatedBeforeLoad = False
+            OnActivated(EventArgs.Empty)
+        End If
+    End Sub
+
+    ' Mono raises Activated for an MDI child shown maximized (as ExpertisApp.OpenForm shows every
+    ' program) while it creates the child's handle, before Load; .NET raises it after Load, and the
+    ' screens' Activated handlers rest on what their Load sets. One raised before Load is held
+    ' until Load has run.
+    Private mLoaded As Boolean
+    Private mActivatedBeforeLoad As Boolean
+
+    Protected Overrides Sub OnActivated(ByVal e As System.EventArgs)
+        If Not mLoaded Then
+            mActivatedBeforeLoad = True
+            Return
+        End If
+        MyBase.OnActivated(e)
     End Sub
 
 

@@ -183,7 +183,7 @@ Partial Public Class GridBase
     ''' it. It adds that column plus any missing check-field columns, then puts back the checks
     ''' stored in CheckTable.
     ''' </summary>
-    Public Sub AddCheckColumnToDataSource(ByVal data As DataTable, ByVal formFilter As Cyrinex.Expertis.Engine.Filter)
+    Public Sub AddCheckColumnToDataSource(ByVal data As DataTable, Optional ByVal formFilter As Cyrinex.Expertis.Engine.Filter = Nothing)
         If RootTable.Columns.Contains("Expertis.CheckValue") Then
             ' The default is the integer 0, so a new row starts as False.
             data.Columns.Add("Expertis.CheckValue", GetType(Boolean)).DefaultValue = 0

@@ -133,7 +133,7 @@ Public Class ExcelViewerGeneral
     Public Shared Function CheckURL(ByVal MyURL As String) As String
         If MyURL.Length > 0 Then
             Dim _ParametroBE As New Business.General.Parametro
-            Dim dtParams As DataTable = _ParametroBE.Filter(Nothing, Nothing, Nothing)
+            Dim dtParams As DataTable = _ParametroBE.Filter()
 
             MyURL = Replace(MyURL, MNomBaseDatosID, ExpertisApp.DataBaseName, 1, -1, CompareMethod.Text)
             MyURL = Replace(MyURL, MNomUserID, ExpertisApp.Token.UserName, 1, -1, CompareMethod.Text)

@@ -43,7 +43,8 @@ Public Class CIMntoFilter
         If HasValue(value) Then mInnerFilter.Add(fieldName, [operator], value)
     End Sub
 
-    Public Sub Add(ByVal fieldName As String, ByVal [operator] As FilterOperator, ByVal value As Object, ByVal dataType As FilterType)
+    ''' <summary>The operator may be left out (Add(field, , value, type)): Equal.</summary>
+    Public Sub Add(ByVal fieldName As String, Optional ByVal [operator] As FilterOperator = FilterOperator.Equal, Optional ByVal value As Object = Nothing, Optional ByVal dataType As FilterType = FilterType.String)
         If HasValue(value) Then mInnerFilter.Add(fieldName, [operator], value, dataType)
     End Sub
 

@@ -299,7 +299,10 @@ Partial Public Class GridMnto
        SetTitle()
      End If
      ' The base OnLoad runs last, and it also runs in design mode.
+     Dim filtro As IFilter = Me.FilterCriteria
      MyBase.OnLoad(e)
+     ' A Load handler that sets the form's filter asks for the data under it.
+     If Not DesignMode AndAlso Not Object.ReferenceEquals(filtro, Me.FilterCriteria) Then GotoRecord(Cyrinex.Expertis.Engine.DataProviderActions.Requery)
    End Sub
 
    Private Sub ApplySecurity()

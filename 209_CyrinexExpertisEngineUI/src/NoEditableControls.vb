@@ -59,7 +59,7 @@ Public Class NoEditableControls
     ''' <summary>
     ''' A null array throws when the loop starts. Each element passes through Add.
     ''' </summary>
-    Public Sub New(ByVal items() As Control)
+    Public Sub New(ByVal ParamArray items() As Control)
         Dim i As Control
         For Each i In items
             Me.Add(i)

@@ -69,10 +69,14 @@ Partial Public Class SimpleMnto
 
     ''' <summary>Controles que sólo se pueden editar en un registro nuevo (p.ej. el código).</summary>
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Content), Category("Expertis")> _
-    Public ReadOnly Property NoEditableControls() As NoEditableControls
+    Public Property NoEditableControls() As NoEditableControls
         Get
             Return mNoEditableControls
         End Get
+        ' The designer sets the whole list (New NoEditableControls(controls)).
+        Set(ByVal value As NoEditableControls)
+            mNoEditableControls = value
+        End Set
     End Property
 
     ''' <summary>Permite o no dar de alta registros desde el formulario.</summary>

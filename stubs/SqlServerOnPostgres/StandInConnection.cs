@@ -170,7 +170,24 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
             }
             m_inner = new NpgsqlConnection(m_target.ConnectionString);
             m_inner.Open();
+            SetDateOrder();
             LoadNameCase();
+        }
+
+        /// <summary>
+        /// SQL Server reads a date written as text in the day/month order of its session's language,
+        /// which at a site is the clients' own; the program writes such dates with the current
+        /// culture ("31/12/2024" in Spanish). The session here takes the same order.
+        /// </summary>
+        private void SetDateOrder()
+        {
+            string pattern = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern.TrimStart();
+            string order = pattern.StartsWith("d", StringComparison.OrdinalIgnoreCase) ? "DMY"
+                         : pattern.StartsWith("y", StringComparison.OrdinalIgnoreCase) ? "YMD" : "MDY";
+            using (NpgsqlCommand command = new NpgsqlCommand("SET DateStyle TO ISO, " + order, m_inner))
+            {
+                command.ExecuteNonQuery();
+            }
         }
 
         private void LoadNameCase()

@@ -10,9 +10,11 @@ Imports System.Threading
 
     Private Almacen As String
     Private Operario As String
+    Private Cultura As CultureInfo
 
     <OneTimeSetUp()> Public Sub Abrir()
         ' The program is Spanish: its dates go through text as dd/MM/yyyy.
+        Cultura = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
         TestSession.Open()
         MonedaInterna()
@@ -30,6 +32,7 @@ Imports System.Threading
 
     <OneTimeTearDown()> Public Sub Cerrar()
         TestSession.Close()
+        Thread.CurrentThread.CurrentCulture = Cultura
     End Sub
 
     Private Function Planificar(ByVal activo As String, ByVal desde As Date, ByVal hasta As Date) As DataRow()

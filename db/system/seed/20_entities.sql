@@ -9,7 +9,7 @@ VALUES ('7a000000-0000-0000-0000-000000000001', 'tbMaestroTipoArticulo', 'Tipos 
 INSERT INTO xentity (identidad, tabla, entidad, clase, ensamblado, sentenciaselect, advancedsearchsql,
                      idprograma, publish, campodescripcion, advsearchautorefresh, logrequired, fedsearch)
 VALUES ('7e000000-0000-0000-0000-000000000001', 'tbMaestroTipoArticulo', 'TipoArticulo',
-        'Cyrinex.Expertis.Business.Negocio.TipoArticulo', 'Expertis.Business.Negocio', NULL, NULL, NULL,
+        'Cyrinex.Expertis.Business.Negocio.TipoArticulo', 'Expertis.Business.Negocio.dll', NULL, NULL, NULL,
         false, 'DescTipo', false, false, false);
 
 -- Its fields (xField: the dictionary the advanced search shows, GetEntityVisibleFields): the key

@@ -58,7 +58,7 @@ WHERE NOT EXISTS (SELECT 1 FROM xtable t WHERE lower(t.tabla) = lower(b.tabla));
 
 INSERT INTO xentity (identidad, tabla, entidad, clase, ensamblado, sentenciaselect, advancedsearchsql,
                      idprograma, publish, campodescripcion, advsearchautorefresh, logrequired, fedsearch)
-SELECT md5('xentity:' || b.entidad)::uuid, b.tabla, b.entidad, b.clase, b.ensamblado, NULL, NULL, NULL,
+SELECT md5('xentity:' || b.entidad)::uuid, b.tabla, b.entidad, b.clase, b.ensamblado || '.dll', NULL, NULL, NULL,
        false, NULL, false, false, false
 FROM business_entities b
 WHERE NOT EXISTS (SELECT 1 FROM xentity e WHERE lower(e.entidad) = lower(b.entidad));

@@ -2,8 +2,8 @@
 -- names its entities and programs in one line apiece. Ids are derived from the names, so they stay
 -- the same on every load. The administrators' group ('90000000-...-001') gets every program.
 
--- An entity on its table (xTable, xEntity; the class and assembly BusinessHelper.CreateBusinessObject
--- loads) and, when given, the fields the advanced search shows (xField: the key fields first).
+-- An entity on its table (xTable, xEntity; the class and assembly file BusinessHelper.CreateBusinessObject
+-- loads: the assembly is stored as its file, "X.dll", which AdminData.AddAsynchronousJob also reads) and, when given, the fields the advanced search shows (xField: the key fields first).
 CREATE FUNCTION standin.seed_entity(p_entidad varchar, p_tabla varchar, p_clase varchar, p_ensamblado varchar,
                                     p_campodescripcion varchar DEFAULT NULL, p_claves varchar[] DEFAULT '{}',
                                     p_campos varchar[] DEFAULT '{}') RETURNS void
@@ -21,7 +21,8 @@ BEGIN
     IF NOT EXISTS (SELECT 1 FROM xentity WHERE lower(entidad) = lower(p_entidad)) THEN
         INSERT INTO xentity (identidad, tabla, entidad, clase, ensamblado, publish, campodescripcion,
                              advsearchautorefresh, logrequired, fedsearch)
-        VALUES (md5('xentity:' || p_entidad)::uuid, p_tabla, p_entidad, p_clase, p_ensamblado, false,
+        VALUES (md5('xentity:' || p_entidad)::uuid, p_tabla, p_entidad, p_clase,
+                CASE WHEN lower(p_ensamblado) LIKE '%.dll' THEN p_ensamblado ELSE p_ensamblado || '.dll' END, false,
                 p_campodescripcion, false, false, false);
     END IF;
     FOREACH v_campo IN ARRAY p_claves || p_campos LOOP

@@ -17,6 +17,8 @@ namespace Janus.Windows.GridEX.EditControls
     {
         internal readonly TextBox tb;
         readonly Button button;
+        /// <summary>The inner text box (the screens clear it through TextBox.Clear()).</summary>
+        public TextBox TextBox { get { return tb; } }
         EditButtonStyle buttonStyle = EditButtonStyle.NoButton;
         Color disabledBackColor = SystemColors.Control;
         Color backColor = SystemColors.Window;
@@ -113,7 +115,7 @@ namespace Janus.Windows.GridEX.EditControls
     /// <summary>A text box for numbers: Value is the parsed number (DBNull or zero when empty, by NullBehavior).</summary>
     public class NumericEditBox : EditBase
     {
-        object lastValue;
+        object lastValue = DBNull.Value;   // the box starts empty: clearing it again raises no ValueChanged
         bool settingText;
         public NumericEditBox() { TextAlignment = TextAlignment.Far; tb.Leave += (s, e) => Reformat(); }
         public NumericEditValueType ValueType { get; set; } = NumericEditValueType.Double;
@@ -239,7 +241,7 @@ namespace Janus.Windows.GridEX.EditControls
         object dataSource; string dataMember;
         bool readOnly;
         Color backColor = SystemColors.Window, disabledBackColor = SystemColors.Control;
-        object lastValue;
+        object lastValue = DBNull.Value;   // no value yet: binding an empty list raises no ValueChanged
         public ComboBase()
         {
             cb = new ComboBox { Dock = DockStyle.Fill, DropDownStyle = ComboBoxStyle.DropDown, FormattingEnabled = true };
@@ -263,10 +265,14 @@ namespace Janus.Windows.GridEX.EditControls
         public string ValueMember { get { return valueMember; } set { valueMember = value; Bind(); } }
         public void SetDataBinding(object dataSource, string dataMember) { this.dataSource = dataSource; this.dataMember = dataMember; Bind(); }
 
+        bool binding;
         void Bind()
         {
             object v = Value;
             IList list = DataHelper.GetList(dataSource, dataMember);
+            // The inner list selects its first item and then none while it is rebound; those passing
+            // states are no change of the value, which is only checked once the binding is done.
+            binding = true;
             try
             {
                 cb.DataSource = null;
@@ -278,9 +284,12 @@ namespace Janus.Windows.GridEX.EditControls
                 if (!string.IsNullOrEmpty(displayMember)) cb.DisplayMember = displayMember;
                 if (!string.IsNullOrEmpty(valueMember)) cb.ValueMember = valueMember;
                 cb.SelectedIndex = -1;
+                binding = false;
                 if (v != null && !(v is DBNull)) Value = v;
             }
             catch (ArgumentException) { }
+            finally { binding = false; }
+            CheckValueChanged();
         }
 
         /// <summary>The value (ValueMember) of the selected item; DBNull when none.</summary>
@@ -325,6 +334,8 @@ namespace Janus.Windows.GridEX.EditControls
         public bool DroppedDown { get { return cb.DroppedDown; } set { cb.DroppedDown = value; } }
         public int DropDownWidth { get { return cb.DropDownWidth; } set { if (value > 0) cb.DropDownWidth = value; } }
         public int Count { get { return cb.Items.Count; } }
+        /// <summary>Text typed that matches no item of the list.</summary>
+        public bool NotInList { get { return cb.SelectedIndex < 0 && cb.Text.Length > 0 && cb.FindStringExact(cb.Text) < 0; } }
         public void SelectAll() { cb.SelectAll(); }
         public string SelectedText { get { return cb.SelectedText; } set { cb.SelectedText = value; } }
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); cb.BackColor = Enabled ? backColor : disabledBackColor; }
@@ -340,6 +351,7 @@ namespace Janus.Windows.GridEX.EditControls
         protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
         void CheckValueChanged()
         {
+            if (binding) return;
             object v = Value;
             if (DataHelper.ValuesEqual(v, lastValue) && (v is DBNull) == (lastValue is DBNull)) return;
             lastValue = v;

@@ -1226,7 +1226,9 @@ namespace Janus.Windows.GridEX
             dgv.RowValidating += Dgv_RowValidating;
             dgv.UserAddedRow += Dgv_UserAddedRow;
             dgv.UserDeletingRow += Dgv_UserDeletingRow;
-            dgv.SelectionChanged += (s, e) => { if (!binding) OnSelectionChanged(EventArgs.Empty); };
+            // while the current cell moves, the change of selection is told once the move is done (a handler may
+            // change the columns, which the move still reads)
+            dgv.SelectionChanged += (s, e) => { if (binding) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else OnSelectionChanged(EventArgs.Empty); };
             dgv.CurrentCellChanged += Dgv_CurrentCellChanged;
             dgv.RowPrePaint += Dgv_RowPrePaint;
             dgv.CellFormatting += Dgv_CellFormatting;
@@ -1759,12 +1761,36 @@ namespace Janus.Windows.GridEX
             readonly GridEX owner;
             public InnerGrid(GridEX owner) { this.owner = owner; DoubleBuffered = true; }
             protected override bool ProcessDialogKey(Keys keyData) { return owner.RouteDialogKey(keyData); }
+            internal int changingCell;
+            internal bool selectionPending;
             protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
             {
                 if (!owner.BeforeCurrentCellChange(CurrentCellAddress.Y, rowIndex)) return false;
-                return base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick);
+                bool moved;
+                changingCell++;
+                try { moved = base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick); }
+                finally { changingCell--; }
+                if (changingCell == 0 && selectionPending) { selectionPending = false; owner.OnSelectionChanged(EventArgs.Empty); }
+                return moved;
             }
             internal bool BaseProcessDialogKey(Keys keyData) { return base.ProcessDialogKey(keyData); }
+            // Mono's grid keeps in its selected rows the rows that leave it (a new data source, a
+            // rebuild of the columns), and unselecting them later (ClearSelection, Dispose) throws:
+            // they are dropped from the selection as they go.
+            static readonly System.Reflection.FieldInfo selectedRowsField = typeof(DataGridView).GetField("selected_rows", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
+            static readonly System.Reflection.FieldInfo listField = typeof(BaseCollection).GetField("list", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
+            void DropRowsGoneFromSelection()
+            {
+                var rows = selectedRowsField == null || listField == null ? null : selectedRowsField.GetValue(this);
+                var list = rows == null ? null : listField.GetValue(rows) as ArrayList;
+                if (list == null) return;
+                for (int i = list.Count - 1; i >= 0; i--)
+                    if (!(list[i] is DataGridViewRow row) || row.DataGridView != this) list.RemoveAt(i);
+            }
+            protected override void OnRowsRemoved(DataGridViewRowsRemovedEventArgs e) { DropRowsGoneFromSelection(); base.OnRowsRemoved(e); }
+            protected override void OnDataBindingComplete(DataGridViewBindingCompleteEventArgs e) { DropRowsGoneFromSelection(); base.OnDataBindingComplete(e); }
+            protected override void OnColumnRemoved(DataGridViewColumnEventArgs e) { DropRowsGoneFromSelection(); base.OnColumnRemoved(e); }
+            protected override void Dispose(bool disposing) { if (disposing) DropRowsGoneFromSelection(); base.Dispose(disposing); }
             protected override bool ProcessDataGridViewKey(KeyEventArgs e)
             {
                 if (e.KeyCode == Keys.Delete && !IsCurrentCellInEditMode && owner.dgv.AllowUserToDeleteRows && CurrentRow != null && !CurrentRow.IsNewRow)

@@ -51,13 +51,48 @@ namespace Janus.Windows.GridEX
                 if (e.Name == "RootTable") LoadTable(grid.RootTable, e);
                 else if (e.Name == "FormatStyles") LoadFormatStyles(grid.FormatStyles, e);
                 else if (e.Name == "ImageList" || e.Name == "LayoutReferences") continue;
+                else if (e.Name == "DropDowns") LoadDropDowns(grid, e);
                 else SetProperty(grid, e);
             }
+            // a column names its drop-down by key (<DropDown>key</DropDown>)
+            var rootCols = root["RootTable"] == null ? null : root["RootTable"]["Columns"];
+            if (rootCols != null)
+                foreach (XmlNode cn in rootCols.ChildNodes)
+                {
+                    if (!(cn is XmlElement ce) || ce["DropDown"] == null) continue;
+                    var col = grid.RootTable.Columns[ce.GetAttribute("ID")];
+                    if (col != null) col.DropDown = grid.DropDowns[ce["DropDown"].InnerText];
+                }
             // format conditions and row styles name their styles by key
             var t = grid.RootTable;
             foreach (GridEXFormatCondition fc in t.FormatConditions)
                 if (fc.FormatStyle != null && !string.IsNullOrEmpty(fc.FormatStyle.Key) && grid.FormatStyles[fc.FormatStyle.Key] != null)
                     fc.FormatStyle = grid.FormatStyles[fc.FormatStyle.Key];
+        }
+
+        /// <summary>The grid's drop-downs (<DropDowns><DropDown0 ID="key"><RootTable>columns</RootTable>...), by key.</summary>
+        static void LoadDropDowns(GridEX grid, XmlElement e)
+        {
+            foreach (XmlNode n in e.ChildNodes)
+            {
+                if (!(n is XmlElement de)) continue;
+                string key = de.GetAttribute("ID");
+                var dd = grid.DropDowns[key] ?? grid.DropDowns.Add(key);
+                foreach (XmlNode pn in de.ChildNodes)
+                {
+                    if (!(pn is XmlElement pe)) continue;
+                    if (pe.Name == "RootTable")
+                    {
+                        var t = new GridEXTable();
+                        LoadTable(t, pe);
+                        dd.Columns.Clear();
+                        var cols = new ArrayList();
+                        foreach (GridEXColumn c in t.Columns) cols.Add(c);
+                        foreach (GridEXColumn c in cols) { t.Columns.Remove(c); dd.Columns.Add(c); }
+                    }
+                    else SetProperty(dd, pe);
+                }
+            }
         }
 
         static void LoadTable(GridEXTable t, XmlElement e)
@@ -353,6 +388,7 @@ namespace Janus.Windows.Common.Layouts
     {
         public JanusLayoutReference() { }
         public JanusLayoutReference(string reference) { Reference = reference; }
+        public JanusLayoutReference(string reference, object instance) { Reference = reference; Instance = instance; }
         public string Reference { get; set; }
         public object Instance { get; set; }
     }

@@ -775,7 +775,8 @@ namespace Janus.Windows.GridEX
         }
         public static bool IsNumeric(object o)
         {
-            return o is byte || o is sbyte || o is short || o is ushort || o is int || o is uint || o is long || o is ulong || o is float || o is double || o is decimal;
+            // An enum member matches its number (a combo's Value set to enumBoolean.Todos finds the row -1).
+            return o is byte || o is sbyte || o is short || o is ushort || o is int || o is uint || o is long || o is ulong || o is float || o is double || o is decimal || o is Enum;
         }
         public static object ConvertTo(object value, Type type)
         {

@@ -178,6 +178,9 @@ namespace Janus.Windows.UI.CommandBars
             get { var d = Definition; return Commands.Count > 0 || d == null || d == this ? Commands : d.Commands; }
         }
 
+        /// <summary>The same as PerformClick (the name the form bases' callers use).</summary>
+        public void InvokeOnClick() { PerformClick(); }
+
         /// <summary>Raises Click on this command (and its definition) and CommandClick on the bar, menu and manager.</summary>
         public void PerformClick()
         {
