@@ -94,6 +94,8 @@ End Enum
 ''' </summary>
 Public Enum EnumAsientosEstado
     NoPuedeGrabarCabecera = ResultadoADDApuntes.Correcto
+    ''' <summary>The rental deposits' posting reads an entry not in this state as failed.</summary>
+    EST_ERROR = ResultadoADDApuntes.Correcto
 End Enum
 
 ''' <summary>States of an entry as the posting of treasury movements reads them: Diario, the entry reached the journal (see ResultadoADDApuntes).</summary>

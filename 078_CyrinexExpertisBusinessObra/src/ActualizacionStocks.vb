@@ -89,7 +89,7 @@ Public Class ActualizacionStocks
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' One transaction is opened before the loop, so every line in the table is posted
             ' inside it.
-            ProcessServer.ExecuteTask(AddressOf Comunes.BeginTransaction, services)
+            ProcessServer.ExecuteTask(Of Object)(AddressOf Comunes.BeginTransaction, Nothing, services)
             For Each dr As DataRow In dt.Rows
                 Dim dtLote As DataTable = Nothing
                 Dim dtSeries As DataTable = Nothing

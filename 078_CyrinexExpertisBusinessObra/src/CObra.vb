@@ -133,6 +133,7 @@ Partial Public Class ObraCabecera
 #End Region
 
 #Region "Clase para el proceso de Recálculo de la Obra"
+#If False Then
   <Serializable()> _
   Public Class datosRecalculoObra
     Public IDObra As Int32
@@ -143,6 +144,7 @@ Partial Public Class ObraCabecera
       Me.NombreProcedimiento = NombreProcedimiento
     End Sub
   End Class
+#End If
 #End Region
 
 #Region "Clase para el proceso de Cambio de Datos del Cliente"

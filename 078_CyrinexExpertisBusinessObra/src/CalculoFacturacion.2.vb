@@ -175,7 +175,7 @@ Partial Public Class CalculoFacturacion
                             ' whole 500.
                             TotalQAlquilada = dblQExcesoContadores
                             ' QAlquilada = La cantidad de unidades que se alquilan es siempre 1, los que varia es QTiempo
-                            Dim datosDto As New GeneralObras.datosAplicarDtos(Nz(oNewRowAux("Precio"), 0), Nz(oNewRowAux("QInterna"), 0), Nz(oNewRowAux("QTiempo"), 0), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
+                            Dim datosDto As New GeneralObras.datosAplicarDtos(Nz(oNewRowAux("Precio"), 0), Nz(oNewRowAux("QInterna"), 0), CDbl(Nz(oNewRowAux("QTiempo"), 0)), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
                             oNewRowAux("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, datosDto, services)
 
                             oNewRowAux("Seguimiento") = data.infoCalculo.Seguimiento & strSeguimiento
@@ -219,7 +219,7 @@ Partial Public Class CalculoFacturacion
 
 
                         ' QAlquilada = La cantidad de unidades que se alquilan es siempre 1, los que varia es QTiempo
-                        Dim datosDto As New GeneralObras.datosAplicarDtos(Nz(oNewRowAux("Precio"), 0), Nz(oNewRowAux("QInterna"), 0), Nz(oNewRowAux("QTiempo"), 0), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
+                        Dim datosDto As New GeneralObras.datosAplicarDtos(Nz(oNewRowAux("Precio"), 0), Nz(oNewRowAux("QInterna"), 0), CDbl(Nz(oNewRowAux("QTiempo"), 0)), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
                         oNewRowAux("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, datosDto, services)
 
                         oNewRowAux("Seguimiento") = data.infoCalculo.Seguimiento & strSeguimiento

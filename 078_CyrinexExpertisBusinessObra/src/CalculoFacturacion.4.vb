@@ -119,7 +119,7 @@ Partial Public Class CalculoFacturacion
                 ' When there is no billable time, the amount is zero and no discounts are applied.
                 If data.infoCalculo.QTiempo > 0 Then
                     oDatos = New GeneralObras.datosAplicarDtos(Nz(drv.Item("Precio"), 0), Nz(dr.Item("QServida"), 0), _
-                                                               Nz(drv.Item("QTiempo"), 0), data.infoAlbaran.Dto1, _
+                                                               CDbl(Nz(drv.Item("QTiempo"), 0)), data.infoAlbaran.Dto1, _
                                                                data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
                     drv.Item("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double) _
                             (AddressOf GeneralObras.AplicarDtos, oDatos, services)
@@ -161,7 +161,7 @@ Partial Public Class CalculoFacturacion
                     drvConsumo.Item("ConsumoAlquiler") = bFacturarAlquiler
                     drvConsumo.Item("Precio") = dr.Item("Precio")
                     oDatosConsumo = New GeneralObras.datosAplicarDtos(Nz(dr.Item("Precio"), 0), Nz(dr.Item("QServida"), 0), _
-                                                               1, dr.Item("Dto1"), _
+                                                               1.0, dr.Item("Dto1"), _
                                                                dr.Item("Dto2"), dr.Item("Dto3"))
 
                     drvConsumo.Item("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double) _

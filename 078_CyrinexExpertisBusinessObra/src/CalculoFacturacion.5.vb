@@ -163,7 +163,7 @@ Partial Public Class CalculoFacturacion
                         MedidaAFacturar = MedidasXLimiteOcupacion
                         ' Reads Precio, QInterna and QTiempo from the row, so all of them must be
                         ' final at this point.
-                        DtoExceso = New GeneralObras.datosAplicarDtos(Nz(drVencimiento("Precio"), 0), Nz(drVencimiento("QInterna"), 0), Nz(drVencimiento("QTiempo"), 0), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
+                        DtoExceso = New GeneralObras.datosAplicarDtos(Nz(drVencimiento("Precio"), 0), Nz(drVencimiento("QInterna"), 0), CDbl(Nz(drVencimiento("QTiempo"), 0)), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
                         drVencimiento("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, DtoExceso, services)
 
                         drVencimiento("Seguimiento") = data.infoCalculo.Seguimiento & SeguimientoExceso
@@ -229,7 +229,7 @@ Partial Public Class CalculoFacturacion
 
                 ' With no rental days, the amount is 0 and discounts are not applied.
                 If data.infoCalculo.QTiempo > 0 Then
-                    Dim objDtos As New GeneralObras.datosAplicarDtos(Nz(drVencimiento("Precio"), 0), Nz(drVencimiento("QInterna"), 0), Nz(drVencimiento("QTiempo"), 0), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
+                    Dim objDtos As New GeneralObras.datosAplicarDtos(Nz(drVencimiento("Precio"), 0), Nz(drVencimiento("QInterna"), 0), CDbl(Nz(drVencimiento("QTiempo"), 0)), data.infoAlbaran.Dto1, data.infoAlbaran.Dto2, data.infoAlbaran.Dto3)
                     drVencimiento("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, objDtos, services)
                 Else
                     drVencimiento("Importe") = 0

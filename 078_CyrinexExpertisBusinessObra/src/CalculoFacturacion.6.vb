@@ -109,7 +109,7 @@ Partial Public Class CalculoFacturacion
                         drPrim("NSerieObligatorio") = Nz(dtArt.Rows(0)("NSerieObligatorio"), False)
 
                         ' Nulls become 0 so the discount calculation always gets numbers.
-                        Dim dataDto As New GeneralObras.datosAplicarDtos(Nz(drPrim("Precio"), 0), Nz(drPrim("QInterna"), 0), Nz(drPrim("QTiempo"), 0), Nz(drPrim("Dto1"), 0), Nz(drPrim("Dto2"), 0), Nz(drPrim("Dto3"), 0))
+                        Dim dataDto As New GeneralObras.datosAplicarDtos(Nz(drPrim("Precio"), 0), Nz(drPrim("QInterna"), 0), CDbl(Nz(drPrim("QTiempo"), 0)), Nz(drPrim("Dto1"), 0), Nz(drPrim("Dto2"), 0), Nz(drPrim("Dto3"), 0))
                         drPrim("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, dataDto, services)
 
                         ' The trace is not reset per counter, so each line carries the trace

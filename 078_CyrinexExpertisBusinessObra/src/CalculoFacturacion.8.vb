@@ -171,8 +171,8 @@ Partial Public Class CalculoFacturacion
             Dim articulo As ArticuloInfo = services.GetService(Of EntityInfoCache(Of ArticuloInfo))() _
                                                    .GetEntity(infoVencimiento.IDArticulo)
 
-            If Length(articulo.IDFamilia) > 0 Then dr("IDTipo") = articulo.IDFamilia
-            If Length(articulo.IDTipo) > 0 Then dr("IDFamilia") = articulo.IDTipo
+            If Length(articulo.IDTipo) > 0 Then dr("IDTipo") = articulo.IDTipo
+            If Length(articulo.IDFamilia) > 0 Then dr("IDFamilia") = articulo.IDFamilia
         End If
 
         dr("IDObra") = infoVencimiento.IDObra

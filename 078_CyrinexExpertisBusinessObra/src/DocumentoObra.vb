@@ -9,7 +9,7 @@ Imports Cyrinex.Expertis.Business.BusinessEnum
 ''' name.
 ''' </summary>
 Public Class DocumentoObra
-	Inherits Business.Negocio.DocumentoPrevistos
+	Inherits DocumentoPrevistos
 
 
 #Region "Cabeceras Hijos"

@@ -115,7 +115,7 @@ Public MustInherit Class DocumentoPrevistos
                         ' Both certification entities run the same task on the deleted row
                         ' wrapped with this document.
                         Case GetType(ObraCertificacionTrabajo).Name, GetType(ObraCertificacionMedicion).Name
-                            Dim DataDoc As New Lornezo.Business.General.DataDocRow(Me, dr)
+                            Dim DataDoc As New Business.General.DataDocRow(Me, dr)
                             ProcessServer.ExecuteTask(Of Business.General.DataDocRow)(New BusinessProcesses.Task(Of Business.General.DataDocRow)(AddressOf ProcesoObra.ActualizarObraCertificacionTrabajo), DataDoc, prg)
                             Me.RecalcularObra = True
                         Case GetType(ObraPresupMedicion).Name

@@ -201,7 +201,7 @@ Public Class ObraCentro
                 ' The price and sale amount are rewritten only when the derived price exists
                 ' and differs from the current one. If it matches, nothing else on the line
                 ' changes.
-                If dcm.Venta.HasValue AndAlso dcm.Venta <> data.Current.Item("PrecioVentaA") Then
+                If Not dcm.Cancel AndAlso dcm.Venta <> data.Current.Item("PrecioVentaA") Then
                     data.Current.Item("PrecioVentaA") = dcm.Venta
                     Dim dam As New General.Comunes.datosAplicarMargen(Nz(data.Current.Item("ImpPrevCentroA"), 0), Nz(data.Current.Item("MargenPrev"), 0))
                     ProcessServer.ExecuteTask(Of General.Comunes.datosAplicarMargen)(AddressOf General.Comunes.AplicarMargen, dam, services)

@@ -160,7 +160,7 @@ Public Class ObraMOD
         ProcessServer.ExecuteTask(Of GeneralObras.datosCalculoPrecioVenta)(AddressOf GeneralObras.CalcularPrecioVenta, oDatosCal, services)
         ' When no price is computed, or it matches the current one, the rule stops here: amounts
         ' are not touched and no rounding runs.
-        If oDatosCal.Venta.HasValue AndAlso oDatosCal.Venta <> data.Current("PrecioVentaA") Then
+        If Not oDatosCal.Cancel AndAlso oDatosCal.Venta <> data.Current("PrecioVentaA") Then
           data.Current("PrecioVentaA") = oDatosCal.Venta
           Dim oDatosAplicarMargen As New Comunes.datosAplicarMargen(Nz(data.Current("ImpPrevModA"), 0), Nz(data.Current("MargenPrev"), 0))
           ProcessServer.ExecuteTask(Of Comunes.datosAplicarMargen)(AddressOf Comunes.AplicarMargen, oDatosAplicarMargen, services)

@@ -434,7 +434,7 @@ Public Class ObraMaterial
                 ' Discounted purchase amount from price, units, valuation unit (null becomes
                 ' 1) and the three discounts (null becomes 0). The margin is then applied to
                 ' it to obtain ImpPrevMatVentaA.
-                Dim cDto As New GeneralObras.datosAplicarDtos(Nz(data.Current("PrecioPrevMatA"), 0), Nz(data.Current("QUnidad"), 0), Nz(data.Current("UdValoracion"), 1), Nz(data.Current("Dto1"), 0), Nz(data.Current("Dto2"), 0), Nz(data.Current("Dto3"), 0))
+                Dim cDto As New GeneralObras.datosAplicarDtos(CDbl(Nz(data.Current("PrecioPrevMatA"), 0)), CDbl(Nz(data.Current("QUnidad"), 0)), CInt(Nz(data.Current("UdValoracion"), 1)), CDbl(Nz(data.Current("Dto1"), 0)), CDbl(Nz(data.Current("Dto2"), 0)), CDbl(Nz(data.Current("Dto3"), 0)))
                 Dim impPrevMatVentaAAux As Double = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, cDto, services)
 
                 Dim dMargen As New Comunes.datosAplicarMargen(Nz(impPrevMatVentaAAux, 0), Nz(data.Current("MargenPrev"), 0))

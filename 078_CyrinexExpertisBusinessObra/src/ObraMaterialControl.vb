@@ -208,7 +208,7 @@ Public Partial Class ObraMaterialControl
             data.Current.Item(data.ColumnName) = data.Value
             ' ObtenerDatosArticulo returns the accessor that replaces data.Current. Every later
             ' step, including the Activo check, works on the returned one.
-            data.Current = ProcessServer.ExecuteTask(Of IPropertyAccessor, IPropertyAccessor)(AddressOf Lornezo.Business.Negocio.Articulo.ObtenerDatosArticulo, data.Current, services)
+            data.Current = ProcessServer.ExecuteTask(Of IPropertyAccessor, IPropertyAccessor)(AddressOf Business.Negocio.Articulo.ObtenerDatosArticulo, data.Current, services)
             If Not data.Current.Item("Activo") Then ApplicationService.GenerateError("El material | no está activo.", data.Value)
             ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GetDatosObraMaterial, data.Current, services)
             ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GetTarifaCosteArticulo, data.Current, services)

@@ -40,7 +40,7 @@ Partial Public Class ObraPresupCabecera
     <Task()> Public Shared Sub AsignarCentroGestion(ByVal data As DataRow, ByVal services As ServiceProvider)
         ' asignamos centro de gestión
         Dim usuarioCentroGestion As New UsuarioCentroGestion.UsuarioCentroGestionInfo
-        usuarioCentroGestion = ProcessServer.ExecuteTask(Of UsuarioCentroGestion.UsuarioCentroGestionInfo, UsuarioCentroGestion.UsuarioCentroGestionInfo)(AddressOf UsuarioCentroGestion.ObtenerUsuarioCentroGestion, usuarioCentroGestion, services)
+        usuarioCentroGestion = ProcessServer.ExecuteTask(Of UsuarioCentroGestion.UsuarioCentroGestionInfo, UsuarioCentroGestion.UsuarioCentroGestionInfo)(AddressOf Negocio.UsuarioCentroGestion.ObtenerUsuarioCentroGestion, usuarioCentroGestion, services)
         Dim strCodCentroGestion As String = usuarioCentroGestion.IDCentroGestion
         If Length(strCodCentroGestion) > 0 Then data("IDCentroGestion") = strCodCentroGestion
     End Sub

@@ -131,7 +131,7 @@ Public Class ObraPresupCentro
                 ProcessServer.ExecuteTask(Of GeneralObras.datosCalculoPrecioVenta)(AddressOf GeneralObras.CalcularPrecioVenta, dtPrecioVenta, services)
                 ' Amounts are rebuilt and rounded only when the derived price differs from the
                 ' current one. Otherwise only the margin is stored.
-                If dtPrecioVenta.Venta.HasValue AndAlso dtPrecioVenta.Venta <> data.Current("PrecioVentaA") Then
+                If Not dtPrecioVenta.Cancel AndAlso dtPrecioVenta.Venta <> data.Current("PrecioVentaA") Then
                     data.Current("PrecioVentaA") = dtPrecioVenta.Venta
                     Dim dtMargen As New Comunes.datosAplicarMargen(Nz(data.Current("ImpPresupCentroA"), 0), Nz(data.Current("MargenPresup"), 0))
                     ProcessServer.ExecuteTask(Of Comunes.datosAplicarMargen)(AddressOf Comunes.AplicarMargen, dtMargen, services)

@@ -85,7 +85,7 @@ Public Class ObraPresupMOD
 
                 ' When no sale price can be derived from the rate and margin, or it is unchanged,
                 ' the amounts and rounding are left as they are.
-                If datosPrecio.Venta.HasValue AndAlso datosPrecio.Venta <> data.Current("PrecioVentaA") Then
+                If Not datosPrecio.Cancel AndAlso datosPrecio.Venta <> data.Current("PrecioVentaA") Then
                     data.Current("PrecioVentaA") = datosPrecio.Venta
 
                     Dim DatosAplicarMargen As New Comunes.datosAplicarMargen(Nz(data.Current("ImpPresupModA"), 0), Nz(data.Current("MargenPresup"), 0))

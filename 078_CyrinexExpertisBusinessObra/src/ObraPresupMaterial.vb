@@ -208,7 +208,7 @@ Public Class ObraPresupMaterial
                 data.Current("PrecioVentaA") = datos.PrecioVentaA
 
                 'cargar importe venta correspondiente
-                Dim dtosAplicarDtos As New datosAplicarDtos(Nz(data.Current("PrecioPresupMatA"), 0), Nz(data.Current("QUnidad"), 0), Nz(data.Current("UdValoracion"), 1), Nz(data.Current("Dto1"), 0), Nz(data.Current("Dto2"), 0), Nz(data.Current("Dto3"), 0))
+                Dim dtosAplicarDtos As New datosAplicarDtos(CDbl(Nz(data.Current("PrecioPresupMatA"), 0)), CDbl(Nz(data.Current("QUnidad"), 0)), CInt(Nz(data.Current("UdValoracion"), 1)), CDbl(Nz(data.Current("Dto1"), 0)), CDbl(Nz(data.Current("Dto2"), 0)), CDbl(Nz(data.Current("Dto3"), 0)))
                 Dim Coste As Double = ProcessServer.ExecuteTask(Of datosAplicarDtos, Double)(AddressOf AplicarDtos, dtosAplicarDtos, services)
                 Dim dtosAplicarMargen As New Business.General.Comunes.datosAplicarMargen(Nz(Coste, 0), Nz(data.Current("MargenPresup"), 0))
                 ProcessServer.ExecuteTask(Of Business.General.Comunes.datosAplicarMargen)(AddressOf Business.General.Comunes.AplicarMargen, dtosAplicarMargen, services)

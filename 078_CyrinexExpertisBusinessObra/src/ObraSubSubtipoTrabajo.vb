@@ -24,14 +24,14 @@ Public Class ObraSubSubtipoTrabajo
 
         MyBase.RegisterValidateTasks(validateProcess)
 
-        validateProcess.AddTask(AddressOf ValidarIDTipoObra)
-        validateProcess.AddTask(AddressOf ValidarIDTipoTrabajo)
-        validateProcess.AddTask(AddressOf ValidarIDSubTipoTrabajo)
-        validateProcess.AddTask(AddressOf ValidarIDSubSubTipoTrabajo)
-        validateProcess.AddTask(AddressOf ValidarDescSubSubTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDTipoObra)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDSubTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDSubSubTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarDescSubSubTipoTrabajo)
         ' The duplicate lookup is registered after every key part has been checked as
         ' required.
-        validateProcess.AddTask(AddressOf ValidarClaveDuplicada)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClaveDuplicada)
 
     End Sub
 

@@ -26,14 +26,14 @@ Public Class ObraSubtipoTrabajo
 
         MyBase.RegisterValidateTasks(validateProcess)
 
-        validateProcess.AddTask(AddressOf ValidarIDTipoObra)
-        validateProcess.AddTask(AddressOf ValidarIDTipoTrabajo)
-        validateProcess.AddTask(AddressOf ValidarIDSubTipoTrabajo)
-        validateProcess.AddTask(AddressOf ValidarDescSubTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDTipoObra)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarIDSubTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarDescSubTipoTrabajo)
         ' The duplicate lookup is registered after every key part has been checked as
         ' required.
-        validateProcess.AddTask(AddressOf ValidarClaveDuplicada)
-        validateProcess.AddTask(AddressOf ValidarAnalisis)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClaveDuplicada)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarAnalisis)
     End Sub
 
     <Task()> Public Shared Sub ValidarIDTipoObra(ByVal data As DataRow, ByVal services As ServiceProvider)

@@ -24,8 +24,8 @@ Public Class ObraTipo
 
         MyBase.RegisterValidateTasks(validateProcess)
         ' The required and length checks are registered before the duplicate lookup.
-        validateProcess.AddTask(AddressOf ValidarClavePrimaria)
-        validateProcess.AddTask(AddressOf ValidarClaveDuplicada)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClavePrimaria)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClaveDuplicada)
 
     End Sub
 

@@ -26,10 +26,10 @@ Public Class ObraTipoTrabajo
 
         MyBase.RegisterValidateTasks(validateProcess)
 
-        validateProcess.AddTask(AddressOf ValidarTipoObra)
-        validateProcess.AddTask(AddressOf ValidarClavePrimaria)
-        validateProcess.AddTask(AddressOf ValidarDescTipoTrabajo)
-        validateProcess.AddTask(AddressOf ValidarClaveDuplicada)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarTipoObra)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClavePrimaria)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarDescTipoTrabajo)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClaveDuplicada)
 
     End Sub
 

@@ -76,7 +76,7 @@ Partial Public Class ProcesoObra
                         dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") - HR
                     End If
                     ' Runs whichever table the last lookup returned, even when it has no rows.
-                    UpdateTable(dtTrabajo)
+                    BusinessHelper.UpdateTable(dtTrabajo)
                 End If
             Next
         End If
@@ -130,7 +130,7 @@ Partial Public Class ProcesoObra
                         Dim dtSusT As DataTable = New ObraTarea().SelOnPrimaryKey(data("IDTarea", DataRowVersion.Original))
                         If Not dtSusT Is Nothing AndAlso dtSusT.Rows.Count > 0 Then
                             dtSusT.Rows(0)("HorasReal") = dtSusT.Rows(0)("HorasReal") - HR
-                            UpdateTable(dtSusT)
+                            BusinessHelper.UpdateTable(dtSusT)
                         End If
                     End If
                     dtTemp.Rows(0)("HorasReal") = dtTemp.Rows(0)("HorasReal") + data("HorasRealMod")
@@ -139,7 +139,7 @@ Partial Public Class ProcesoObra
                 End If
 
                 'Actualizamos los datos de la tarea 
-                UpdateTable(dtTemp)
+                BusinessHelper.UpdateTable(dtTemp)
 
             End If
         End If
@@ -193,7 +193,7 @@ Partial Public Class ProcesoObra
                     dt.Rows(0)("HorasReal") = data("HorasRealMod")
                 End If
             End If
-            UpdateTable(dt)
+            BusinessHelper.UpdateTable(dt)
         End If
     End Sub
 

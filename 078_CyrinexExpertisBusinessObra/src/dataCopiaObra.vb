@@ -1,6 +1,6 @@
 <Serializable()> _
 Public Class dataCopiaObra
-    Inherits Cyrinex.Expertis.Business.Negocio.dataCopia
+    Inherits dataCopia
 
     ''' <summary>
     ''' ConfiguracionCopia stays Nothing until a caller assigns it.

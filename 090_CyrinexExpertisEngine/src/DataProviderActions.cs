@@ -29,7 +29,14 @@ namespace Cyrinex.Expertis.Engine
         Initialize = 10, Load = Initialize,
         // A given record loaded again (Reload), the data under the current filter (FilterActual),
         // and an action not known (Unknown).
-        Reload = GoRecord, FilterActual = All, Unknown = None
+        Reload = GoRecord, FilterActual = All, Unknown = None,
+        // ... and the data under the form's own filter (Custom, the programmes' changes dialog).
+        Custom = All,
+        // The resources diagram's: a new record (New), a record looked up by its key (Find) and
+        // the record shown again after its changes are cancelled (Cancel).
+        New = NewRecord, Find = 11, Cancel = 12,
+        // The company data screen's first (and only) record.
+        FindFirst = GoFirst
 			}
 			#endregion
 }

@@ -32,7 +32,11 @@ namespace Cyrinex.Expertis.Engine
         // ... and the item price updates StartByString for a text code.
         StartByString = String,
         // ... and the projects ArrayString for a list of line ids given as an array.
-        ArrayString = Numeric
+        ArrayString = Numeric,
+        // ... and the customer risk history's Like for a text value.
+        Like = String,
+        // ... and the online questions' consultation DateInterval for a bound of a date range.
+        DateInterval = DateTime
     }
     #endregion
 }

@@ -16,6 +16,13 @@ namespace Cyrinex.Expertis.Engine
         // The item screens' grids linked to the record in the header.
         Cabecera = ChildMode,
         // The stock queries' result grids (CIMnto), filled by their own query, not on load.
-        Details = ChildMode
+        Details = ChildMode,
+        // The customer risk dialog's grid (frmSuperar), read on its own.
+        LeftJoin = NoRelation,
+        // The companies' advanced query's result grids (filled by its own query) and the activity
+        // resources dialog's grid (read through its own filter).
+        LikeSecondary = NoRelation, NestedRelation = NoRelation,
+        // The centre calendar's days, linked to the centre shown (Slave).
+        Slave = ChildMode
     }
 }

@@ -10,6 +10,8 @@ namespace Cyrinex.Expertis.Engine
         None = ActiveRecord, Requery = AllRecords, AfterDelete = AllRecords,
         // ... and the item dialogs: the active record only (No, NeverRequery), or every record
         // (Always, AllDetailRecords).
-        No = ActiveRecord, NeverRequery = ActiveRecord, Always = AllRecords, AllDetailRecords = AllRecords
+        No = ActiveRecord, NeverRequery = ActiveRecord, Always = AllRecords, AllDetailRecords = AllRecords,
+        // ... and the activity resources dialog (the active record only).
+        SingleRecord = ActiveRecord
     }
 }

@@ -1214,6 +1214,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumcentroTipoCentro
         centroInterno
         centroExterno
+        ' The centre screen's name for an external (subcontracted) centre.
+        cenenuTCSubcontratista = centroExterno
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -233,7 +233,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' ... and the stock and shipment queries' names for it; their names for no and yes.
         Todos = NoInicializado
         All = NoInicializado
+        ' ... and the insured risk query's (no filter).
+        NoCare = NoInicializado
         Ninguno = NoInicializado
+        ' ... and the advanced companies query's (Robinson list not filtered).
+        enumBNinguno = NoInicializado
+        NotDefined = NoInicializado
         Falso = No
         Negativo = No
         Positivo = Si

@@ -334,6 +334,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ltxTextoLargo = prtString
         ltxEnumerado = prtEnumerado
         ltxBusqAvanzada = prtEntidad
+        ' ... and the questionnaire's question types (tbMaestroCuestion.TipoCuestion): yes/no
+        ' (Valores), text, date, amount, a defined enumeration (Valores_Definidos, Enumerados), an
+        ' entity's value, and a long text that no check applies to (Memo).
+        Valores = prtBoolean
+        Texto = prtString
+        Fecha = prtDate
+        Importe = prtDouble
+        Valores_Definidos = prtEnumerado
+        Enumerados = prtEnumerado
+        Entidad = prtEntidad
+        Memo = 7
     End Enum
 
     Public Enum enumrControlProduccion

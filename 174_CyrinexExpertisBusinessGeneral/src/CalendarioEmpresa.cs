@@ -11,7 +11,7 @@ namespace Cyrinex.Expertis.Business.General
     /// The company's calendar (tbCalendarioEmpresa): one row a day (Fecha) with the kind of day
     /// (TipoDia: 0 a working day) and its shift. Lead times are counted on it in working days.
     /// </summary>
-    public class CalendarioEmpresa : BusinessHelper
+    public partial class CalendarioEmpresa : BusinessHelper
     {
         private const string cnEntidad = "tbCalendarioEmpresa";
 

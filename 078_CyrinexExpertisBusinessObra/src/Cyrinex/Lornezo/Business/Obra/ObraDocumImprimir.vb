@@ -1,16 +1,16 @@
 Imports Cyrinex.Expertis.Business.Obra
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Engine
 
-Namespace Global.Cyrinex.Lornezo.Business.Obra
+Namespace Global.Cyrinex.Expertis.Business.Obra
 ''' <summary>
 ''' Rows for job documents to print. No addnew task is registered, so the ID is filled only when the
 ''' row is updated.
 ''' </summary>
 Public Class ObraDocumImprimir
-    Inherits Cyrinex.Lornezo.Engine.BE.BusinessHelper
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
     Const cnEntidad As String = "tbObraDocumImprimir"
 
     Public Sub New()

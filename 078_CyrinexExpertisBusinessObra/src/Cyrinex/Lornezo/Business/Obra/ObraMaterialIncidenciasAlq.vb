@@ -1,16 +1,16 @@
 Imports Cyrinex.Expertis.Business.Obra
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Engine
 
-Namespace Global.Cyrinex.Lornezo.Business.Obra
+Namespace Global.Cyrinex.Expertis.Business.Obra
 ''' <summary>
 ''' Rules for rental incidents on a job material line. Deleting one is blocked while a matching
 ''' billing milestone exists.
 ''' </summary>
 Public Class ObraMaterialIncidenciasAlq
-    Inherits Cyrinex.Lornezo.Engine.BE.BusinessHelper
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
     Const cnEntidad As String = "tbObraMaterialIncidenciasAlq"
 
     Public Sub New()

@@ -3,16 +3,16 @@ Option Strict On
 Option Explicit On
 
 Imports Cyrinex.Expertis.Business.Obra
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
 
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.Financiero
-Imports Cyrinex.Lornezo.Business.CRM
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.Financiero
+Imports Cyrinex.Expertis.Business.CRM
 
-Namespace Global.Cyrinex.Lornezo.Business.Obra
+Namespace Global.Cyrinex.Expertis.Business.Obra
     ''' <summary>
     ''' Updates one project document by running the registered steps in sequence.
     ''' </summary>

@@ -2,17 +2,17 @@ Option Compare Text
 Option Strict Off
 
 Imports Cyrinex.Expertis.Business.Obra
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses
-Imports Cyrinex.Lornezo.Engine.DAL
-Imports Cyrinex.Lornezo.Engine.Message
-Imports Cyrinex.Lornezo.Engine.Remoting
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
+Imports Cyrinex.Expertis.Engine.DAL
+Imports Cyrinex.Expertis.Engine.Message
+Imports Cyrinex.Expertis.Engine.Remoting
 
-Namespace Global.Cyrinex.Lornezo.Business.Obra
+Namespace Global.Cyrinex.Expertis.Business.Obra
     ''' <summary>
     ''' Assigns IDs and derived values to a property sale document before it is saved.
     ''' </summary>

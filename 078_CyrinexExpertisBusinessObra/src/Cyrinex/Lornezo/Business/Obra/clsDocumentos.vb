@@ -1,18 +1,18 @@
 Option Compare Text
 
 Imports Cyrinex.Expertis.Business.Obra
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.DA
-Imports Cyrinex.Lornezo.Engine.DN
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.Financiero
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.CRM
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.DA
+Imports Cyrinex.Expertis.Engine.DN
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.Financiero
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.CRM
 Imports System.Reflection
-Imports Cyrinex.Lornezo.Engine.DA.ErrorHandler
-Namespace Global.Cyrinex.Lornezo.Business.Obra
+Imports Cyrinex.Expertis.Engine.DA.ErrorHandler
+Namespace Global.Cyrinex.Expertis.Business.Obra
 
     <Serializable()> _
     Public Class dataAlbaran
