@@ -145,7 +145,7 @@ Public Class CalibracionEquipo
                         "ON VfrmUltimaCalibracion.IDCalibracionEquipo = tbCalibracionEquipo.IDCalibracionEquipo " & _
                         "where VfrmUltimaCalibracion.IDCalibracionEquipo = '" & Replace(StrID, "'", "''") & "'"
         Dim mData As New Engine.DAL.AdminData
-        Dim Dt As DataTable = mData.Execute(strSQL)
+        Dim Dt As DataTable = mData.Execute(strSQL, Engine.DAL.ExecuteCommand.DataTable)
         ' Stays at the Date default (MinValue) when the equipment has no calibration row or no
         ' period.
         Dim datFecha As Date

@@ -95,7 +95,7 @@ Public Class RecepcionLinea
         'Detectamos los criterios del Albaran de compra
         Dim Dt As DataTable = New Engine.BE.DataEngine().Filter("vNegCriteriosValoracionAlbaranCompra", Filter)
         If Not Dt Is Nothing AndAlso Dt.Rows.Count > 0 Then
-            Dim oLineaAlbaranCompraValoracion As New Negocio.AlbaranCompraValoracion
+            Dim oLineaAlbaranCompraValoracion As New AlbaranCompraValoracion
             Dim Filt As New Filter
             For Each DrValoracion As DataRow In Dt.Select
                 Filt.Add("IDLineaAlbaran", DrValoracion("IDLineaAlbaran"))

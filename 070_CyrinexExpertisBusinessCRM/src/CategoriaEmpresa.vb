@@ -3,7 +3,7 @@
 ''' holds, for each company, the code of a record of another entity (Entidad: "Cliente",
 ''' "Proveedor"): the customer or supplier the company is.
 ''' </summary>
-Public Class CategoriaEmpresa
+Partial Public Class CategoriaEmpresa
     Inherits BusinessHelper
 
     Private Const cnEntidad As String = "tbMaestroCategoriaEmpresa"

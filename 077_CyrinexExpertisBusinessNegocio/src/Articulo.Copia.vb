@@ -24,7 +24,7 @@ Partial Public Class Articulo
     ''' from (IDArticuloPadre), what else is copied, and the new item's characteristic values (left
     ''' empty: copied from the original when InfoCopiar.Caracteristicas, otherwise none).
     ''' </summary>
-    <Serializable()> Public Class DatosArtCopia
+    <Serializable()> Partial Public Class DatosArtCopia
         Public IDArticulo As String
         Public IDArticuloNew As String
         Public DescArticulo As String

@@ -1,10 +1,10 @@
 ''' <summary>
-''' The standard cost of the articles: the article's own standard price (tbMaestroArticulo
-''' PrecioEstandarA), and the cost built up along its main structure and route (the view
+''' The standard cost of the articles (see ArticuloCosteEstandar.Calculo.vb): the article's own
+''' standard price (tbMaestroArticulo PrecioEstandarA), and the cost built up along its main structure and route (the view
 ''' vNegOrdenFabricacionArticulo names them): the standard price of the components and the execution
 ''' time of the operations at their centre's hourly rate, up to an operation's sequence.
 ''' </summary>
-Public Class ArticuloCosteEstandar
+Partial Public Class ArticuloCosteEstandar
 
     ''' <summary>A time (Tiempo) in a unit (UdTiempo) to express in hours.</summary>
     <Serializable()> Public Class DataTiempoOperacion

@@ -7,7 +7,7 @@
 ''' Quantity scales of a customer's price for an article (tbArticuloClienteLinea): from QDesde
 ''' units on, Precio (PVP with VAT) and the discounts Dto1 to Dto3.
 ''' </summary>
-Public Class ArticuloClienteLinea
+Partial Public Class ArticuloClienteLinea
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloClienteLinea"
     Public Sub New()

@@ -129,7 +129,7 @@ Partial Public Class ArticuloProveedor
     End Sub
 End Class
 
-Public Class ArticuloCliente
+Partial Public Class ArticuloCliente
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloCliente"
     Public Sub New()
@@ -161,7 +161,7 @@ Public Class ArticuloNSerie
     End Sub
 End Class
 
-Public Class ArticuloEstructura
+Partial Public Class ArticuloEstructura
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloEstructura"
     Public Sub New()
@@ -169,7 +169,7 @@ Public Class ArticuloEstructura
     End Sub
 End Class
 
-Public Class ArticuloRuta
+Partial Public Class ArticuloRuta
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbArticuloRuta"
     Public Sub New()

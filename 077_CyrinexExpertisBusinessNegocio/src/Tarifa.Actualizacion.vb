@@ -324,6 +324,7 @@ Partial Public Class Tarifa
                 Dim n As DataRow = nuevas.NewRow()
                 Copiar(l, n)
                 n("IDTarifa") = IDTarifa
+                n("IDArticulo") = IDArticulo
                 ctx.Precios(l, n, IDArticulo, data)
                 nuevas.Rows.Add(n)
             Next

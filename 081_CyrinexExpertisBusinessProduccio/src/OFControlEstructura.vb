@@ -57,6 +57,7 @@ Partial Public Class OFControlEstructura
 
     <Task()> Public Shared Sub AsignarStocksDr(ByVal data As DataRow, ByVal services As ServiceProvider)
         Dim dos As New DataCtrlEst
+        dos.Dr = data
         ' Each row gets its own empty StockData table.
         dos.StockData = New Hashtable
         ProcessServer.ExecuteTask(Of DataCtrlEst)(AddressOf AsignarStocks, dos, services)

@@ -280,7 +280,7 @@ Public Class OrdenEstructura
             vcOF = "vNegOfsExistentes"
         End If
 
-        dtArticulos = New DataEngine().Filter(vcHCS, , data.StrWhere, "IDComponente")
+        dtArticulos = New DataEngine().Filter(vcHCS, DirectCast(Nothing, String), data.StrWhere, "IDComponente")
         If Not dtArticulos Is Nothing AndAlso dtArticulos.Rows.Count > 0 Then
             For Each drArt In dtArticulos.Select
                 If Not AreEquals(IDArticulo, drArt("IDComponente")) Then

@@ -29,7 +29,8 @@ Public Class ParametroProduccion
     Public ReadOnly Property UbicacionNoDefinida() As General.Parametro.infoUbicacion
         Get
             If mInfoUbicacion Is Nothing Then
-                mInfoUbicacion = DirectCast(New General.Parametro, General.Parametro).UbicacionNoDefinida()
+                mInfoUbicacion = New General.Parametro.infoUbicacion
+                mInfoUbicacion.IDUbicacion = DirectCast(New General.Parametro, General.Parametro).UbicacionNoDefinida()
             End If
             Return mInfoUbicacion
         End Get

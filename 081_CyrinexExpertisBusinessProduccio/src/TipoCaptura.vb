@@ -306,7 +306,7 @@ Public Class TipoCaptura
         Catch ex As System.Exception
             ' The log sits beside the executable and is appended to. An exception ends this
             ' order's export, but lines already written remain.
-            Dim swSalida As New IO.StreamWriter(IO.Path.Combine(Application.StartupPath, "CapturaDatos.log"), True)
+            Dim swSalida As New IO.StreamWriter(IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "CapturaDatos.log"), True)
             ' sNomArch is the last file name assigned. If the failure occurred while building
             ' a line, that may be an earlier file, and it is empty when no file was reached.
             Dim sLineaOut As String = Now & vbTab & ex.Message & vbTab & sNomArch & vbNewLine

@@ -443,10 +443,12 @@ Public Class Programador
             End If
 
             If data.QBuena = 0 Then
-                With New DataConvertASegundos
+                Dim oConvPrep As New DataConvertASegundos
+                With oConvPrep
                     .DblTime = data.TiempoPrep
                     .LngUDMedida = CInt(data.UdTiempoPrep)
                 End With
+                oCarga.LngCargaPrep = CLng(ProcessServer.ExecuteTask(Of DataConvertASegundos, Double)(AddressOf ConvertASegundos, oConvPrep, services))
             End If
         End If
 

@@ -255,13 +255,13 @@ namespace Cyrinex.Expertis.Business.Visor {
         [Task()]
         public static DataTable GetAllArticulos(object data, ServiceProvider services) {
             DataEngine engine = new DataEngine();
-            return engine.RetrieveData("vCF_Articulos", null, null, "IdArticulo", false);
+            return engine.RetrieveData("vCF_Articulos", null, (IFilter)null, "IdArticulo", false);
         }
     
         [Task()]
         public static DataTable GetCentrosAlternativos(object data, ServiceProvider services) {
             DataEngine engine = new DataEngine();
-            return engine.RetrieveData("vCF_CentrosAlternativos", null, null, "IdRutaOp", false);
+            return engine.RetrieveData("vCF_CentrosAlternativos", null, (IFilter)null, "IdRutaOp", false);
         }
     
         [Task()]

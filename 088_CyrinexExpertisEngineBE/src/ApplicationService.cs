@@ -1419,13 +1419,15 @@ namespace Cyrinex.Expertis.Engine.BE
             throw new Exception(msg);
         }
 
-        public string GetMessageText(string message)
+        // Virtual, as DataEngine's methods are, so that a call on a new object
+        // ("New ApplicationService().GetMessageText(...)") reaches it through its proxy and context under Mono.
+        public virtual string GetMessageText(string message)
         {
             return AdminData.GetMessageText(message);
         }
 
 
-        public string GetMessageText(string message, Guid languageId)
+        public virtual string GetMessageText(string message, Guid languageId)
         {
             return AdminData.GetMessageText(message, languageId);
         }

@@ -21,7 +21,9 @@ namespace Cyrinex.Expertis.Engine.DAL
         DataSet = ExecuteReader,
         Execute = ExecuteNonQuery,
         // The production planner's name of the default mode, a statement that returns no rows.
-        Defaulted = ExecuteNonQuery
+        Defaulted = ExecuteNonQuery,
+        // The configurator's name of a query that gives a table.
+        Search = ExecuteReader
     }
     /// <summary>
     /// Database access contract. The Sys variants run against the system database; the others run

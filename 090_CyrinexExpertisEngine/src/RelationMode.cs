@@ -23,6 +23,8 @@ namespace Cyrinex.Expertis.Engine
         // resources dialog's grid (read through its own filter).
         LikeSecondary = NoRelation, NestedRelation = NoRelation,
         // The centre calendar's days, linked to the centre shown (Slave).
-        Slave = ChildMode
+        Slave = ChildMode,
+        // The customer's buyers dialog (FrmComprador), whose grid is read through the filter it is given.
+        Relational = NoRelation
     }
 }

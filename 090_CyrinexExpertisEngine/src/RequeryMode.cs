@@ -12,6 +12,8 @@ namespace Cyrinex.Expertis.Engine
         // (Always, AllDetailRecords).
         No = ActiveRecord, NeverRequery = ActiveRecord, Always = AllRecords, AllDetailRecords = AllRecords,
         // ... and the activity resources dialog (the active record only).
-        SingleRecord = ActiveRecord
+        SingleRecord = ActiveRecord,
+        // ... and the customer's buyers dialog (every record of its grid).
+        Data = AllRecords
     }
 }

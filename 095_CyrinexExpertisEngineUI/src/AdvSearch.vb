@@ -58,7 +58,11 @@ Public Class AdvSearch
         ButtonImage = Resources.AdvSearchIcon.ToBitmap
         Me.DisabledBackColor = Color.White
 
-        mNeededData = New RelatedData(RelationMode.Lookup)
+        ' The box reads the row of its view whose SecondaryDataFields match the record's
+        ' PrimaryDataFields (none when the record has no value), read again when a rule changes
+        ' them: a complementary relation. Read on its own it showed the first row of its view for
+        ' an empty value.
+        mNeededData = New RelatedData(RelationMode.ComplementaryMode)
 
     End Sub
 
@@ -1218,6 +1222,8 @@ Public Class AdvSearch
                     ' again.
                     If [Global].AreDifferents(mValue, objBinding.BindingManagerBase.Current(objBinding.BindingMemberInfo.BindingField)) Then
                         FindValue(mValue, GetValueField, False, False)
+                        ' .NET's EndCurrentEdit takes the control's new value into the record; Mono's does not.
+                        objBinding.WriteValue()
                         objBinding.BindingManagerBase.EndCurrentEdit()
                     End If
                 Else

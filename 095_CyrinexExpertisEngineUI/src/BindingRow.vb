@@ -100,6 +100,11 @@ Public Class BindingPropertyDescriptor : Inherits PropertyDescriptor
 
     Private mPropertyType As Type
     Private mColName As String
+    ' The row and column a binding is writing and the value it writes, while the write (and the
+    ' rules and refresh it starts) runs.
+    <ThreadStatic()> Private Shared sFilaEscrita As DataRow
+    <ThreadStatic()> Private Shared sColumnaEscrita As String
+    <ThreadStatic()> Private Shared sValorEscrito As Object
 
     Public Overrides Function CanResetValue(ByVal component As Object) As Boolean
 
@@ -118,6 +123,13 @@ Public Class BindingPropertyDescriptor : Inherits PropertyDescriptor
     Public Overrides Function GetValue(ByVal component As Object) As Object
         Try
             If DirectCast(component, BindingRow).mDRV Is Nothing Then Return DBNull.Value
+            ' While a binding writes this column, the refresh the write starts (the form's rules,
+            ' BusinessCalled) reads the value being written: .NET does not push a binding's value
+            ' back into its control while it is writing it; Mono does, and the column still holds
+            ' the old value then.
+            If sFilaEscrita IsNot Nothing AndAlso sFilaEscrita Is DirectCast(component, BindingRow).mDRV AndAlso sColumnaEscrita = Me.mColName Then
+                Return If(sValorEscrito, DBNull.Value)
+            End If
             If DirectCast(component, BindingRow).mDRV.IsNull(Me.mColName) Then
                 ' A null Byte() column returns Nothing instead of DBNull, so image or binary
                 ' bindings get a null reference. Any failed read, such as an unknown column,
@@ -149,7 +161,15 @@ Public Class BindingPropertyDescriptor : Inherits PropertyDescriptor
             ' unedited record does not become modified.
             Dim actual As Object = DirectCast(component, BindingRow).mDRV(Me.mColName)
             If Object.Equals(actual, value) OrElse (actual Is DBNull.Value AndAlso (value Is Nothing OrElse Object.Equals(value, String.Empty))) Then Return
-            DirectCast(component, BindingRow).mDRV(Me.mColName) = value
+            Dim filaAnterior As DataRow = sFilaEscrita, columnaAnterior As String = sColumnaEscrita, valorAnterior As Object = sValorEscrito
+            sFilaEscrita = DirectCast(component, BindingRow).mDRV
+            sColumnaEscrita = Me.mColName
+            sValorEscrito = value
+            Try
+                DirectCast(component, BindingRow).mDRV(Me.mColName) = value
+            Finally
+                sFilaEscrita = filaAnterior : sColumnaEscrita = columnaAnterior : sValorEscrito = valorAnterior
+            End Try
         Catch
         End Try
     End Sub

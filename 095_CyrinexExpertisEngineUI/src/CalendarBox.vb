@@ -160,6 +160,16 @@ Public Class CalendarBox : Inherits Janus.Windows.CalendarCombo.CalendarCombo : 
         End Set
     End Property
 
+    ''' <summary>
+    ''' The text part of the box: the query screens empty their date filters with TextBox.Clear().
+    ''' </summary>
+    <Browsable(False)> _
+    Public ReadOnly Property TextBox() As CalendarBoxText
+        Get
+            Return New CalendarBoxText(Me)
+        End Get
+    End Property
+
     <DefaultValue(GetType(Janus.Windows.CalendarCombo.EditStyle), "Free")> _
     Public Overloads Property EditStyle() As Janus.Windows.CalendarCombo.EditStyle
         Get

@@ -14,4 +14,6 @@ Public Enum CheckFieldType
     DoubleType = Numeric
     Campo = Numeric
     Int = Numeric
+    ' ... and the companies query's number of labels to print.
+    MixedNotSaveReserve = Numeric
 End Enum

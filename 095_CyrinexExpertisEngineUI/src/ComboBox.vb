@@ -693,7 +693,9 @@ Public Class ComboBox
             ' through Count and Item.
             cm = Me.BindingContext(Me)
             If Not cm Is Nothing Then
-                If Not Me.Text Is Nothing Then
+                ' While SetData rebinds, the value changes before the view gets its sort column;
+                ' the position is set once the view is sorted.
+                If Not Me.Text Is Nothing AndAlso Len(mdvwDataView.Sort) > 0 Then
                     ' Find returns -1 when the value is not in the sort column, for example after
                     ' the bound value was removed from the lookup table.
                     intIndex = mdvwDataView.Find(Me.Value)

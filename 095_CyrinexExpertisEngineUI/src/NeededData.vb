@@ -23,6 +23,14 @@ Public Class NeededData : Implements INeedData
     End Sub
 
     ''' <summary>
+    ''' The view name doubles as the name; the entity is set afterwards (EntityName). No relation
+    ''' fields or filter are set.
+    ''' </summary>
+    Public Sub New(ByVal viewNameValue As String)
+        Me.New(viewNameValue, viewNameValue, Nothing, Nothing, Nothing, Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
     ''' The view name doubles as the name. No relation fields or filter are set.
     ''' </summary>
     Public Sub New(ByVal viewNameValue As String, ByVal entityNameValue As String)

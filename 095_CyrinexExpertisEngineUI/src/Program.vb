@@ -1791,12 +1791,13 @@ Partial Public Class ExpertisApp
         oService.RunEntityProcess(GetType(TEntity), entityProcess, data)
     End Sub
 
-    Shared Function ExecuteTask(Of TIn, TOut)(ByVal task As BusinessProcesses.Task(Of TIn, TOut), ByVal data As TIn) As TOut
+    ' The data is optional: a task that needs none (Moneda.MonedaA, ...) is called with the task alone.
+    Shared Function ExecuteTask(Of TIn, TOut)(ByVal task As BusinessProcesses.Task(Of TIn, TOut), Optional ByVal data As TIn = Nothing) As TOut
         Dim oService As New DataEngine()
         Return oService.ExecuteTask(task.Method.DeclaringType, task.Method.Name, data)
     End Function
 
-    Shared Sub ExecuteTask(Of TIn)(ByVal task As BusinessProcesses.Task(Of TIn), ByVal data As TIn)
+    Shared Sub ExecuteTask(Of TIn)(ByVal task As BusinessProcesses.Task(Of TIn), Optional ByVal data As TIn = Nothing)
         Dim oService As New DataEngine()
         oService.ExecuteTask(task.Method.DeclaringType, task.Method.Name, data)
     End Sub

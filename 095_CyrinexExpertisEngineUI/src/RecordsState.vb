@@ -30,4 +30,14 @@ Public Enum RecordsState
     DataBrowsing = Saved
     DataEditing = Modified
     DataAdding = [New]
+    ' ... and the company screens: the query mode a consultation opens in (Consulta), a record
+    ' or a query's result shown (Browse), no record or no query run yet (NoRecords, Undefined).
+    Consulta = Search
+    Browse = Saved
+    NoRecords = Initialize
+    Undefined = Initialize
+    ' ... and the company data screen's record shown again after its save (Normal).
+    Normal = Saved
+    ' ... and the online questions' consultation, whose results are shown with no pending changes (NoEditable).
+    NoEditable = Saved
 End Enum

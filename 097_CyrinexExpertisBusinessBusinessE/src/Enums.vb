@@ -139,6 +139,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     ''' </summary>
     Public Enum enumTipoAccion
         AsignarCampo = 0
+        ' The configurator's names: assigning a value, and (new) a calculation.
+        tpAccionAsignar = AsignarCampo
+        Calculo = 1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -247,6 +250,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Formula
         ' The characteristic screen's name for a value entered.
         entrada = Valor
+        ' The configurator's names: a characteristic asked of the user (explicit, plain) or worked out
+        ' by a formula (implicit); and (new) a discrete one of a configuration family, an expert one
+        ' set by the rules, a functional one.
+        Explicita = Valor
+        Caracteristica = Valor
+        Implicita = Formula
+        Discreta = 2
+        Experto = 3
+        Funcional = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -508,6 +520,14 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoDato
         Alfanumerico
         Numerico
+        ' The configurator's names: text, number, and (new) a yes/no value.
+        [String] = Alfanumerico
+        Number = Numerico
+        Numero = Numerico
+        NumericType = Numerico
+        TDNumero = Numerico
+        enumTipoDatoNumerico = Numerico
+        TipoBoolean = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -572,6 +592,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         CondicionRuta
         AccionEstructura
         AccionRuta
+        ' The evaluator's names: a characteristic, a condition, an action, and (new) a conditioned
+        ' action and a formula.
+        teCaracteristica = Caracteristica
+        teCondicion = CondicionEstructura
+        teAccion = AccionEstructura
+        Condicion = CondicionEstructura
+        Accion = AccionEstructura
+        AccionCondicionada = 5
+        Formula = 6
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -886,6 +915,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoPrecio
         PrecioConfigurado
         PrecioEstandar
+        ' The configurator's names: a price calculated from the configuration, or the article's fixed one.
+        enumTipoCalculado = PrecioConfigurado
+        enumTipoFijo = PrecioEstandar
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -957,12 +989,26 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The characteristic screen's names: a list of values (defecto) or a range (rango).
         defecto = Discreto
         rango = Continuo
+        ' The configurator's names: values from a list (enumerated, fixed) or in a range (min-max); an
+        ' action's literal or formula value; and (new) a yes/no (logical) characteristic.
+        Enumerado = Discreto
+        enumValorDiscreto = Discreto
+        Fijo = Discreto
+        NoEnumerado = Continuo
+        MinMax = Continuo
+        ValorLiteral = 0
+        Formula = 1
+        SolLogic = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoValorAccion
         ValorFijo
         Formula
+        ' The configurator's names of a given value and a formula.
+        tvAccionDato = ValorFijo
+        Valor = ValorFijo
+        tvAccionFormula = Formula
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -66,7 +66,7 @@ Partial Public Class cfgEvaluadorCabecera
                 For Each rowEst As DataRowView In dv
                     ' Reset for each row, so a non-configurable component contributes no price.
                     Dim precioDescompComp As Double = 0
-                    Dim ArtComp As General.EntityInfoCache(Of ArticuloInfo) = services.GetService(Of General.EntityInfoCache(Of ArticuloInfo))()
+                    Dim ArtComp As Business.General.EntityInfoCache(Of ArticuloInfo) = services.GetService(Of Business.General.EntityInfoCache(Of ArticuloInfo))()
                     Dim ArtBase As ArticuloInfo = ArtComp.GetEntity(rowEst.Row("IDComponente"))
                     If ArtBase.Configurable Then
                         ' Si el componente es configurable tendremos que calcular su precio y

@@ -53,11 +53,11 @@ Partial Public Class cfgEvaluadorCabecera
         ' The ID is assigned as soon as the row is created, before the counter sets
         ' NEvaluador.
         data("IDEvaluador") = AdminData.GetAutoNumeric
-        Dim fDatosDefaultCounterValue As New General.Contador.DatosDefaultCounterValue()
+        Dim fDatosDefaultCounterValue As New Business.General.Contador.DatosDefaultCounterValue()
         fDatosDefaultCounterValue.row = data
         fDatosDefaultCounterValue.EntityName = New cfgEvaluadorCabecera().Entity
         fDatosDefaultCounterValue.FieldName = "NEvaluador"
-        ProcessServer.ExecuteTask(Of General.Contador.DatosDefaultCounterValue)(AddressOf General.Contador.LoadDefaultCounterValue, fDatosDefaultCounterValue, services)
+        ProcessServer.ExecuteTask(Of Business.General.Contador.DatosDefaultCounterValue)(AddressOf Business.General.Contador.LoadDefaultCounterValue, fDatosDefaultCounterValue, services)
         ' New evaluators start as Pendiente and dated today, without a time part.
         data("Estado") = enumEstadoEvaluador.Pendiente
         data("FechaCreacion") = Date.Today()
@@ -231,7 +231,7 @@ Partial Public Class cfgEvaluadorCabecera
         If result.EvaluacionCorrecta Then
             Dim precio As Double = 0
             Dim precioBase As Double = 0
-            Dim dCartera As General.MonedaInfo
+            Dim dCartera As Business.General.MonedaInfo
             If data.CargarEstructura Then
                 ' Si nos llegó una estructura
                 If Length(idEstructura) > 0 Then
@@ -248,7 +248,7 @@ Partial Public Class cfgEvaluadorCabecera
                         ' component lines are added.
                         precioBase = precio
                         ' Actualizar el precio del precio configurable de los componentes
-                        Dim cache As General.MonedaCache = services.GetService(Of General.MonedaCache)
+                        Dim cache As Business.General.MonedaCache = services.GetService(Of Business.General.MonedaCache)
                         ' Rounding uses the decimals of the currency from MonedaCache.MonedaA.
                         dCartera = cache.MonedaA
 
@@ -461,7 +461,7 @@ Partial Public Class cfgEvaluadorCabecera
 
         ' The cache is only consulted for logical characteristics, to check whether a "FALSE"
         ' value is defined for this characteristic.
-        Dim cache As General.EntityInfoCache(Of CaracteristicaValorInfo) = services.GetService(Of General.EntityInfoCache(Of CaracteristicaValorInfo))
+        Dim cache As Business.General.EntityInfoCache(Of CaracteristicaValorInfo) = services.GetService(Of Business.General.EntityInfoCache(Of CaracteristicaValorInfo))
 
         Dim caracteristicasEvaluadas As DataView
         Dim f As New Filter

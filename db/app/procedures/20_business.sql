@@ -7,7 +7,7 @@ CREATE OR REPLACE FUNCTION sp_divisacambio(p_idmoneda varchar, p_fecha timestamp
 RETURNS TABLE (idmoneda varchar, fecha timestamp, cambioa double precision, cambiob double precision)
 LANGUAGE sql STABLE AS $$
     SELECT c.idmoneda, c.fecha, c.cambioa, c.cambiob
-    FROM tbmonedacambio c
+    FROM tbhistoricomoneda c
     WHERE c.idmoneda = p_idmoneda AND c.fecha <= p_fecha
     ORDER BY c.fecha DESC
     LIMIT 1

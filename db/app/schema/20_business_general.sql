@@ -29,8 +29,8 @@ CREATE TABLE "tbMaestroMoneda" (
     "UsuarioAudi" varchar(50)
 );
 
--- Dated exchange rates of a currency, read through sp_DivisaCambio.
-CREATE TABLE "tbMonedaCambio" (
+-- Dated exchange rates of a currency (entity HistoricoMoneda), read through sp_DivisaCambio.
+CREATE TABLE "tbHistoricoMoneda" (
     "IDMoneda" varchar(10) NOT NULL REFERENCES "tbMaestroMoneda" ("IDMoneda"),
     "Fecha" timestamp NOT NULL,
     "CambioA" double precision,

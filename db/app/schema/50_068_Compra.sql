@@ -8,6 +8,7 @@
 CREATE TABLE "tbMaestroTipoCompra" (
     "IDTipoCompra" varchar(10) NOT NULL PRIMARY KEY,
     "DescTipoCompra" varchar(100),
+    "Facturable" boolean DEFAULT true,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50)

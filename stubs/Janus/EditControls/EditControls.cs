@@ -37,6 +37,15 @@ namespace Janus.Windows.EditControls
         public bool WordWrap { get; set; }
         public bool ShowFocusRectangle { get; set; }
         public UIStateStyles StateStyles { get; } = new UIStateStyles();
+        /// <summary>The look of the button while it is the active (default) one; kept.</summary>
+        public Janus.Windows.UI.UIFormatStyle ActiveFormatStyle { get; } = new Janus.Windows.UI.UIFormatStyle();
+        ToolTip toolTip;
+        /// <summary>The text shown when the mouse rests on the button.</summary>
+        public string ToolTipText
+        {
+            get { return toolTip == null ? string.Empty : toolTip.GetToolTip(this); }
+            set { if (toolTip == null) toolTip = new ToolTip(); toolTip.SetToolTip(this, value); }
+        }
     }
 
     /// <summary>A check box whose bound value maps to configurable checked/unchecked/indeterminate values.</summary>

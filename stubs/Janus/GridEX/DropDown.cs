@@ -12,35 +12,26 @@ using System.Windows.Forms;
 
 namespace Janus.Windows.GridEX
 {
-    /// <summary>A bound list used by multi-column combo columns: values by ValueMember, texts by DisplayMember.</summary>
-    public class GridEXDropDown : Component, ISupportInitialize
+    /// <summary>
+    /// A bound list used by multi-column combo columns: values by ValueMember, texts by DisplayMember.
+    /// It is a grid (the program casts a column's drop-down to GridEX to bind it), whose data and
+    /// layout are the grid's own; its Columns are the list's columns (from its layout's RootTable or
+    /// RetrieveStructure).
+    /// </summary>
+    public class GridEXDropDown : GridEX
     {
-        object dataSource; string dataMember;
         public GridEXDropDown() { }
         public GridEXDropDown(IContainer container) { container?.Add(this); }
         public string Key { get; set; }
-        public string Name { get; set; }
-        public object DataSource { get { return dataSource; } set { dataSource = value; } }
-        public string DataMember { get { return dataMember; } set { dataMember = value; } }
         public string DisplayMember { get; set; }
         public string ValueMember { get; set; }
-        public GridEXLayout DesignTimeLayout { get; set; }
         public GridEXColumnCollection Columns { get; } = new GridEXColumnCollection();
-        public int Width { get; set; }
-        public object Tag { get; set; }
-        public VisualStyle VisualStyle { get; set; }
-        public BorderStyle BorderStyle { get; set; }
-        public System.Drawing.Color FlatBorderColor { get; set; }
-        public bool ColumnAutoResize { get; set; }
-        public InheritableBoolean ColumnHeaders { get; set; }
-        public GridEXFormatStyleCollection FormatStyles { get; } = new GridEXFormatStyleCollection();
 
-        public void SetDataBinding(object dataSource, string dataMember) { this.dataSource = dataSource; this.dataMember = dataMember; }
         /// <summary>Columns from the bound data's fields.</summary>
-        public void RetrieveStructure()
+        public new void RetrieveStructure()
         {
             Columns.Clear();
-            IList l = DataHelper.GetList(dataSource, dataMember);
+            IList l = DataHelper.GetList(DataSource, DataMember);
             var props = l == null ? null : DataHelper.GetItemProperties(l);
             if (props == null) return;
             foreach (PropertyDescriptor p in props) Columns.Add(new GridEXColumn(p.Name) { DataMember = p.Name, Caption = p.DisplayName });
@@ -49,7 +40,8 @@ namespace Janus.Windows.GridEX
         internal IEnumerable<GridEXValueListItem> GetValueListItems()
         {
             var vl = new GridEXValueListItemCollection();
-            vl.PopulateValueList(dataSource == null ? null : (object)DataHelper.GetList(dataSource, dataMember), ValueMember, string.IsNullOrEmpty(DisplayMember) ? ValueMember : DisplayMember);
+            object source = DataSource;
+            vl.PopulateValueList(source == null ? null : (object)DataHelper.GetList(source, DataMember), ValueMember, string.IsNullOrEmpty(DisplayMember) ? ValueMember : DisplayMember);
             foreach (GridEXValueListItem i in vl) yield return i;
         }
         internal string GetDisplayText(object value)
@@ -57,8 +49,6 @@ namespace Janus.Windows.GridEX
             foreach (var i in GetValueListItems()) if (DataHelper.ValuesEqual(i.Value, value)) return i.Text;
             return null;
         }
-        public void BeginInit() { }
-        public void EndInit() { }
     }
 
     public class GridEXDropDownCollection : CollectionBase

@@ -292,12 +292,15 @@ namespace Janus.Windows.GridEX.EditControls
             CheckValueChanged();
         }
 
-        /// <summary>The value (ValueMember) of the selected item; DBNull when none.</summary>
+        /// <summary>
+        /// The value (ValueMember) of the selected item; Nothing when none is selected, as Janus gives
+        /// it (the screens compare an unset combo with a value, "cbo.Value <> 2", before they fill it).
+        /// </summary>
         public object Value
         {
             get
             {
-                if (cb.SelectedIndex < 0) return cb.DataSource == null && cb.DropDownStyle != ComboBoxStyle.DropDownList && cb.Text.Length > 0 ? cb.Text : (object)DBNull.Value;
+                if (cb.SelectedIndex < 0) return cb.DataSource == null && cb.DropDownStyle != ComboBoxStyle.DropDownList && cb.Text.Length > 0 ? cb.Text : null;
                 if (string.IsNullOrEmpty(cb.ValueMember)) return cb.SelectedItem;
                 return cb.SelectedValue ?? DBNull.Value;
             }
@@ -353,7 +356,10 @@ namespace Janus.Windows.GridEX.EditControls
         {
             if (binding) return;
             object v = Value;
-            if (DataHelper.ValuesEqual(v, lastValue) && (v is DBNull) == (lastValue is DBNull)) return;
+            // Nothing and DBNull are both "no value": going from one to the other is no change.
+            bool empty = v == null || v is DBNull, wasEmpty = lastValue == null || lastValue is DBNull;
+            if (empty && wasEmpty) return;
+            if (!empty && !wasEmpty && DataHelper.ValuesEqual(v, lastValue)) return;
             lastValue = v;
             OnValueChanged(EventArgs.Empty);
         }

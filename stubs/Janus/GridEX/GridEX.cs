@@ -68,6 +68,21 @@ namespace Janus.Windows.GridEX
             rootTable = new GridEXTable(this);
             Wire();
             bs.ListChanged += Bs_ListChanged;
+            dgv.ColumnHeadersHeightChanged += (s, e) => KeepOneRowShown();
+            dgv.FontChanged += (s, e) => KeepOneRowShown();
+            KeepOneRowShown();
+        }
+
+        /// <summary>
+        /// Mono's grid, when no whole row fits in it (a grid squeezed by a small form), fails on
+        /// going to a row it must scroll to (its scrolling starts before the first row): the inner
+        /// grid keeps at least the height of its headers, one row and the horizontal scroll bar,
+        /// the part the control's bounds can't show being cut off, as the real control shows it.
+        /// </summary>
+        void KeepOneRowShown()
+        {
+            int h = (dgv.ColumnHeadersVisible ? dgv.ColumnHeadersHeight : 0) + dgv.RowTemplate.Height + SystemInformation.HorizontalScrollBarHeight + 2;
+            dgv.MinimumSize = new Size(0, h);
         }
 
         /// <summary>A list that had no items to take fields from when bound (a form's own record list) gets its
@@ -970,7 +985,9 @@ namespace Janus.Windows.GridEX
         // ================= totals =================
 
         /// <summary>Computes an aggregate over the rows shown.</summary>
-        public object GetTotal(GridEXColumn column, AggregateFunction function)
+        public object GetTotal(GridEXColumn column, AggregateFunction function) { return GetTotal(column, function, (GridEXFilterCondition)null); }
+        /// <summary>Computes an aggregate over the rows shown that meet a condition (all of them when it is null).</summary>
+        public object GetTotal(GridEXColumn column, AggregateFunction function, GridEXFilterCondition condition)
         {
             if (column == null || dataSource == null) return null;
             decimal sum = 0; int n = 0; decimal? min = null, max = null; var values = new List<decimal>();
@@ -978,6 +995,7 @@ namespace Janus.Windows.GridEX
             for (int i = 0; i < bs.Count; i++)
             {
                 if (i < dgv.Rows.Count && !dgv.Rows[i].Visible) continue;
+                if (condition != null && !condition.Evaluate(GetRow(i))) continue;
                 object v = GetItemValue(bs[i], column);
                 count++;
                 if (v == null || v is DBNull) continue;

@@ -284,6 +284,7 @@ namespace Janus.Windows.GridEX
         public int ImageIndex { get; set; } = -1;
         public string ImageKey { get; set; }
         public Image HeaderImage { get; set; }
+        public int HeaderImageIndex { get; set; } = -1;
         public Image Image { get; set; }
         public int ColumnSetIndex { get; set; }
         public int ColumnSetRow { get; set; }
@@ -473,6 +474,8 @@ namespace Janus.Windows.GridEX
         public GridEXSortKey Add(GridEXSortKey key) { List.Add(key); return key; }
         public GridEXSortKey Add(GridEXColumn column) { return Add(new GridEXSortKey(column)); }
         public GridEXSortKey Add(GridEXColumn column, SortOrder order) { return Add(new GridEXSortKey(column, order)); }
+        /// <summary>Sorts by the table's column with this key.</summary>
+        public GridEXSortKey Add(string columnKey, SortOrder order) { return Add(new GridEXSortKey(table.Columns[columnKey], order)); }
         public void AddRange(GridEXSortKey[] keys) { foreach (var k in keys) Add(k); }
         public void Remove(GridEXSortKey key) { List.Remove(key); }
         public void Insert(int index, GridEXSortKey key) { List.Insert(index, key); }

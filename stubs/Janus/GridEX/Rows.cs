@@ -118,6 +118,9 @@ namespace Janus.Windows.GridEX
                 if (!r.HasVersion(DataRowVersion.Original)) return false;
                 return !Equals(r[column.DataMember, DataRowVersion.Original], drv[column.DataMember]);
             }
+            // The screens mark a cell they filled by code as changed (so its new row is kept); here the
+            // change is read from the bound row itself, which the value written already marks.
+            set { }
         }
         public GridEXFormatStyle FormatStyle { get; set; }
         public string ToolTipText { get; set; }

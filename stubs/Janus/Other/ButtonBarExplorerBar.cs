@@ -30,6 +30,8 @@ namespace Janus.Windows.ButtonBar
         public UIStateStyles StateStyles { get; } = new UIStateStyles();
         public ButtonBarGroup Group { get; internal set; }
         internal Rectangle bounds;
+        /// <summary>Clicks the item from code: it becomes the bar's selected item and ItemClick is raised.</summary>
+        public void InvokeOnClick() { Group?.owner?.PerformItemClick(this); }
     }
     public class ButtonBarItemCollection : CollectionBase
     {
@@ -129,6 +131,11 @@ namespace Janus.Windows.ButtonBar
                 if (g.Visible && g.header.Contains(e.Location)) { SelectedGroup = g; GroupClick?.Invoke(this, new GroupEventArgs(g)); return; }
             var it = GetItemFromPoint(e.X, e.Y);
             if (it != null && it.Enabled) { SelectedItem = it; Invalidate(); ItemClick?.Invoke(this, new ItemEventArgs(it)); }
+        }
+        internal void PerformItemClick(ButtonBarItem it)
+        {
+            if (!it.Enabled) return;
+            SelectedItem = it; Invalidate(); ItemClick?.Invoke(this, new ItemEventArgs(it));
         }
         public void BeginInit() { }
         public void EndInit() { Invalidate(); }

@@ -213,7 +213,23 @@ namespace Janus.Windows.Schedule
     public class Calendar : MonthCalendar, ISupportInitialize
     {
         Schedule schedule;
-        public Calendar() { DateSelected += (s, e) => { if (schedule != null) schedule.Date = e.Start; }; }
+        public Calendar()
+        {
+            DateSelected += (s, e) => { if (schedule != null) schedule.Date = e.Start; };
+            DateChanged += (s, e) => SelectionChanged?.Invoke(this, EventArgs.Empty);
+        }
+        /// <summary>Raised when the selected days change.</summary>
+        public event EventHandler SelectionChanged;
+        /// <summary>The selected days, from the first to the last.</summary>
+        public DateTime[] SelectedDates
+        {
+            get
+            {
+                var days = new System.Collections.Generic.List<DateTime>();
+                for (var d = SelectionStart.Date; d <= SelectionEnd.Date; d = d.AddDays(1)) days.Add(d);
+                return days.ToArray();
+            }
+        }
         public Schedule Schedule { get { return schedule; } set { schedule = value; } }
         public new CalendarDayOfWeek FirstDayOfWeek { get { return cfd; } set { cfd = value; base.FirstDayOfWeek = Day.Monday; } }
         CalendarDayOfWeek cfd = CalendarDayOfWeek.Monday;

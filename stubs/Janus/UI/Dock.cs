@@ -129,6 +129,16 @@ namespace Janus.Windows.UI.Dock
             if (!own.ForeColor.IsEmpty) caption.ForeColor = own.ForeColor; else if (st != null && !st.ForeColor.IsEmpty) caption.ForeColor = st.ForeColor;
             if (!own.BackColor.IsEmpty) caption.BackColor = own.BackColor;
         }
+        /// <summary>Shows the panel (reopened if closed, slid out if auto-hidden, selected in its group) and gives it the focus.</summary>
+        public void Activate()
+        {
+            Closed = false;
+            Visible = true;
+            if (AutoHide) AutoHideActive = true;
+            if (group != null) group.SelectedPanel = this;
+            BringToFront();
+            Focus();
+        }
         public virtual void BeginInit() { }
         public virtual void EndInit() { UpdateCaption(); }
     }
@@ -138,6 +148,7 @@ namespace Janus.Windows.UI.Dock
     {
         UIPanelInnerContainer inner;
         public UIPanel() { }
+        public UIPanel(string text) { Text = text; }
         public UIPanelInnerContainer InnerContainer
         {
             get { return inner; }

@@ -150,9 +150,31 @@ namespace Janus.Windows.UI.Tab
                     ResumeLayout();
                     if (sel != null && want.Contains(sel)) base.SelectedTab = sel;
                 }
+                ParkHiddenPages();
             }
             finally { syncing = false; }
             RaiseIfChanged();
+        }
+
+        // The real control keeps its hidden pages among its child controls, so a form finds the
+        // controls on them (its data items are read and saved with the record, its bindings work).
+        // A TabControl shows a tab for every page it holds: hidden pages stay in the form's control
+        // tree in a hidden panel beside the tab control instead.
+        Panel hiddenPages;
+        void ParkHiddenPages()
+        {
+            if (Parent == null) return;
+            if (hiddenPages == null) hiddenPages = new Panel { Visible = false, Name = Name + "_HiddenPages" };
+            if (hiddenPages.Parent != Parent) Parent.Controls.Add(hiddenPages);
+            foreach (var p in pages.pages)
+                if (!p.TabVisible && p.Parent != hiddenPages) hiddenPages.Controls.Add(p);
+            for (int i = hiddenPages.Controls.Count - 1; i >= 0; i--)
+                if (!(hiddenPages.Controls[i] is UITabPage p) || !pages.pages.Contains(p) || p.TabVisible) hiddenPages.Controls.RemoveAt(i);
+        }
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            if (!syncing) { syncing = true; try { ParkHiddenPages(); } finally { syncing = false; } }
         }
 
         protected override void OnControlAdded(ControlEventArgs e)

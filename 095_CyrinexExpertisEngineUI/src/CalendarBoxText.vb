@@ -1,0 +1,31 @@
+''' <summary>
+''' The text part of a CalendarBox (CalendarBox.TextBox). Clearing it leaves the box without a
+''' date, as deleting its text does.
+''' </summary>
+Public Class CalendarBoxText
+
+    Private ReadOnly mOwner As CalendarBox
+
+    Friend Sub New(ByVal owner As CalendarBox)
+        mOwner = owner
+    End Sub
+
+    Public Sub Clear()
+        mOwner.Value = DBNull.Value
+    End Sub
+
+    ''' <summary>The date as the box shows it ("" without date); setting "" clears the date.</summary>
+    Public Property Text() As String
+        Get
+            Return mOwner.Text
+        End Get
+        Set(ByVal value As String)
+            If Len(value) = 0 Then
+                Clear()
+            Else
+                mOwner.Value = value
+            End If
+        End Set
+    End Property
+
+End Class

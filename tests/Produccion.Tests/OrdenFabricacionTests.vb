@@ -1,0 +1,165 @@
+' Work orders (081 Produccion): an order made from a sales order or from a forecast (PrcCrearOF, as the
+' planning and the order screens make them) takes its materials from the article's main structure
+' (what each needs with its waste), its operations from the main route, its origin and its number;
+' a report of its operation takes the material out of stock and puts the finished goods in, the
+' order's made quantity follows and a released order starts, it closes by itself when all is made, and deleting the
+' report gives everything back.
+<TestFixture()> Public Class OrdenFabricacionTests
+
+    Private mAlmacen As String
+    Private mCentro As String
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        TestSession.Open()
+        MonedaInterna()
+        Parametro("CONTROLPRO", "11")
+        Parametro("CIERREAUOF", "1")
+        mAlmacen = Almacen()
+        mCentro = Centro(30)
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        TestSession.Close()
+    End Sub
+
+    Private Function Fabricado(ByVal componente As String, ByVal cantidad As Double, Optional ByVal merma As Double = 0) As String
+        Return ArticuloFabricado(mAlmacen, enumofParametrosSalida.SalidaPrimeraOperacion, enumofParametrosEntrada.EntradaPorParte, merma, _
+                                 New Object() {componente, cantidad}, New String() {mCentro})
+    End Function
+
+    <Test()> Public Sub UnaOrdenDeUnPedidoTomaSuEstructuraSuRutaYSuOrigen()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 2, 5)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 50, enumofoTipoOrigen.ofPedido, "PV-1"))
+
+        Assert.AreEqual(art, orden("IDArticulo"))
+        Assert.AreEqual(mAlmacen, orden("IDAlmacen"))
+        Assert.AreEqual(50, orden("QFabricar"))
+        Assert.AreEqual(CInt(enumofEstado.Pendiente), orden("Estado"), "a new order is pending")
+        StringAssert.StartsWith("OF", orden("NOrden"), "numbered by the orders' counter")
+        Assert.AreEqual("E1", orden("IDEstructura"))
+        Assert.AreEqual("R1", orden("IDRuta"))
+
+        Dim mat As DataTable = Materiales(orden("IDOrden"))
+        Assert.AreEqual(1, mat.Rows.Count)
+        Assert.AreEqual(comp, mat.Rows(0)("IDComponente"))
+        ' 2 a unit for 50 units with 5% waste.
+        Assert.AreEqual(105, CDbl(mat.Rows(0)("QNecesaria")), 0.0001)
+        Assert.AreEqual(0, mat.Rows(0)("QConsumida"))
+
+        Dim ops As DataTable = Operaciones(orden("IDOrden"))
+        Assert.AreEqual(1, ops.Rows.Count)
+        Assert.AreEqual(mCentro, ops.Rows(0)("IDCentro"))
+        Assert.AreEqual(50, ops.Rows(0)("QFabricar"), "the operation is to make the order's quantity")
+
+        Dim origenes As DataTable = New OrdenFabricacionOrigen().Filter(New NumberFilterItem("IDOrden", orden("IDOrden")))
+        Assert.AreEqual(1, origenes.Rows.Count)
+        Assert.AreEqual(CInt(enumofoTipoOrigen.ofPedido), origenes.Rows(0)("TipoOrigen"))
+        Assert.AreEqual("PV-1", origenes.Rows(0)("NOrigen"))
+        Assert.AreEqual(50, origenes.Rows(0)("Cantidad"))
+    End Sub
+
+    <Test()> Public Sub UnaOrdenDeUnaPrevisionGuardaElTipoDeSuOrigen()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 20, EnumOrigenPRDOF.PrevisionVenta, "PREV-1"))
+
+        Assert.AreEqual(20, orden("QFabricar"))
+        Assert.AreEqual(20, CDbl(Materiales(orden("IDOrden")).Rows(0)("QNecesaria")), 0.0001)
+        Dim origenes As DataTable = New OrdenFabricacionOrigen().Filter(New NumberFilterItem("IDOrden", orden("IDOrden")))
+        Assert.AreEqual(1, origenes.Rows.Count)
+        Assert.AreEqual(CInt(EnumOrigenPRDOF.PrevisionVenta), origenes.Rows(0)("TipoOrigen"))
+    End Sub
+
+    <Test()> Public Sub UnArticuloQueNoEsDeFabricaNoDaOrden()
+        Dim comp As String = Componente(mAlmacen, 10, 2)
+        Dim log As LogProcess = CrearOF(comp, mAlmacen, 5, enumofoTipoOrigen.ofPedido, "PV-2")
+        Assert.AreEqual(0, log.CreatedElements.Length)
+        Assert.AreEqual(1, log.Errors.Length)
+        StringAssert.Contains("no es de tipo Fábrica", log.Errors(0).MessageError)
+    End Sub
+
+    <Test()> Public Sub UnParteDeLaOperacionConsumeElMaterialYDaEntradaAlProducto()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 2, 5)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 50, enumofoTipoOrigen.ofPedido, "PV-3"))
+
+        Dim lanzada As DataTable = New OrdenFabricacion().SelOnPrimaryKey(orden("IDOrden"))
+        lanzada.Rows(0)("Estado") = enumofEstado.Lanzada
+        Dim bo As New OrdenFabricacion
+        bo.Update(lanzada)
+        Parte(orden("IDOrden"), 10, 20)
+
+        ' 2 a unit with 5% waste for the 20 made.
+        Assert.AreEqual(58, Stock(comp, mAlmacen), 0.0001, "the material left the warehouse")
+        Assert.AreEqual(20, Stock(art, mAlmacen), 0.0001, "the finished goods came in")
+        Dim o As DataRow = LeerOrden(orden("IDOrden"))
+        Assert.AreEqual(20, o("QFabricada"))
+        Assert.AreEqual(20, o("QIniciada"))
+        Assert.AreEqual(CInt(enumofEstado.Iniciada), o("Estado"), "a released order starts with its first report")
+        Assert.AreEqual(Today, o("FechaInicioReal"))
+        Assert.AreEqual(42, CDbl(Materiales(orden("IDOrden")).Rows(0)("QConsumida")), 0.0001)
+        Assert.AreEqual(20, Operaciones(orden("IDOrden")).Rows(0)("QBuena"))
+    End Sub
+
+    <Test()> Public Sub ElParteQueCompletaLaOrdenLaTerminaYLaCostea()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-4"))
+
+        Parte(orden("IDOrden"), 10, 4)
+        Assert.AreNotEqual(CInt(enumofEstado.Terminada), LeerOrden(orden("IDOrden"))("Estado"))
+        Parte(orden("IDOrden"), 10, 6)
+
+        Dim o As DataRow = LeerOrden(orden("IDOrden"))
+        Assert.AreEqual(10, o("QFabricada"))
+        Assert.AreEqual(CInt(enumofEstado.Terminada), o("Estado"), "made what it was to make (CIERREAUOF)")
+        Assert.AreEqual(Today, o("FechaFinReal"))
+        ' 10 of the component at its movements' price, 2.
+        Assert.AreEqual(20, CDbl(o("CosteMatA")), 0.0001)
+    End Sub
+
+    <Test()> Public Sub BorrarElParteDevuelveElMaterialYSacaElProducto()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 3)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-5"))
+        Dim idParte As Integer = Parte(orden("IDOrden"), 10, 5)
+        Assert.AreEqual(85, Stock(comp, mAlmacen), 0.0001)
+        Assert.AreEqual(5, Stock(art, mAlmacen), 0.0001)
+
+        Dim bo As New OFControl
+        bo.Delete(bo.SelOnPrimaryKey(idParte))
+
+        Assert.AreEqual(100, Stock(comp, mAlmacen), 0.0001, "the material is back")
+        Assert.AreEqual(0, Stock(art, mAlmacen), 0.0001, "the goods are out again")
+        Dim o As DataRow = LeerOrden(orden("IDOrden"))
+        Assert.AreEqual(0, o("QFabricada"))
+        Assert.AreEqual(0, CDbl(Materiales(orden("IDOrden")).Rows(0)("QConsumida")), 0.0001)
+    End Sub
+
+    <Test()> Public Sub ConSalidaEnLaUltimaOperacionElPrimerParteNoConsume()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim otro As String = Centro(30)
+        Dim art As String = ArticuloFabricado(mAlmacen, enumofParametrosSalida.SalidaUltimaOperacion, enumofParametrosEntrada.EntradaPorParte, 0, _
+                                              New Object() {comp, 1}, New String() {mCentro, otro})
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-6"))
+
+        Parte(orden("IDOrden"), 10, 10)
+        Assert.AreEqual(100, Stock(comp, mAlmacen), 0.0001, "the first operation issues nothing")
+        Assert.AreEqual(0, Stock(art, mAlmacen), 0.0001, "nor do its goods enter")
+
+        Parte(orden("IDOrden"), 20, 10)
+        Assert.AreEqual(90, Stock(comp, mAlmacen), 0.0001, "the last one issues the material")
+        Assert.AreEqual(10, Stock(art, mAlmacen), 0.0001, "and its goods enter")
+    End Sub
+
+    <Test()> Public Sub SoloSeBorraUnaOrdenPlanificada()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-7"))
+        Dim bo As New OrdenFabricacion
+        Dim ex As Exception = Assert.Catch(Of Exception)(Sub() bo.Delete(bo.SelOnPrimaryKey(orden("IDOrden"))))
+        StringAssert.Contains("cuyo Estado sea 'Planificado'", Mensaje(ex))
+    End Sub
+
+End Class
