@@ -62,7 +62,7 @@ Partial Public Class frmMntoSubfamilias
             ofilt.Add(New StringFilterItem("IDFamilia", FilterOperator.Equal, strIDFamilia))
             .Filter = ofilt
 
-            .Columns("IDCodigo").DropDown.SetDataBinding(New Business.Negocio.CodificacionCabecera().Filter(Nothing, Nothing, Nothing), Nothing)
+            .Columns("IDCodigo").DropDown.SetDataBinding(New Business.Negocio.CodificacionCabecera().Filter(New Filter), Nothing)
 
             ' Entity, view, filter and dropdown must all be set before this call, because it
             ' blocks until the dialog closes.

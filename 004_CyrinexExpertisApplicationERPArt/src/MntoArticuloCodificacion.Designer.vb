@@ -8,6 +8,7 @@ Imports Cyrinex.Expertis.Engine
 
 #End Region
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MntoArticuloCodificacion
     Inherits Engine.UI.SimpleMnto
 

@@ -36,7 +36,7 @@ Partial Public Class MntoTipoArticulos
     End Sub
 
     Protected Overridable Sub LoadDropDowns()
-        CType(Me.jngFamilia.Columns("IDCodigo").DropDown, Janus.Windows.GridEX.GridEX).SetDataBinding(New Cyrinex.Expertis.Business.Negocio.CodificacionCabecera().Filter(), Nothing)
+        Me.jngFamilia.Columns("IDCodigo").DropDown.SetDataBinding(New Cyrinex.Expertis.Business.Negocio.CodificacionCabecera().Filter(), Nothing)
     End Sub
 
     Protected Overridable Sub LoadToolbarActions()

@@ -29,7 +29,7 @@ Public Class frmMntoCaracteristica
 
     Private Sub jngCaracteristica_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles jngCaracteristica.EditingCell
         Try
-            With Me.Grid
+            With Me.jngCaracteristica
                 Select Case e.Column.Key
                     Case "IDCaracteristica"
                         ' A row at -1 or with an empty code gets the lookup button; any row that

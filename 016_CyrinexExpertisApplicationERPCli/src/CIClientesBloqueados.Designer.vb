@@ -74,7 +74,7 @@ Partial Public Class CIClientesBloqueados
         '
         'Grid
         '
-        Me.Grid.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDOperarioBloqueo", "Operario", "IDOperario", New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(New Cyrinex.Expertis.Engine.UI.ASSelectedColumn() {New Cyrinex.Expertis.Engine.UI.ASSelectedColumn("DescOperario", "DescOperarioBloqueo")}), Nothing)})
+        Me.Grid.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDOperarioBloqueo", "Operario", "IDOperario", New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(New Cyrinex.Expertis.Engine.UI.ASSelectedColumn() {New Cyrinex.Expertis.Engine.UI.ASSelectedColumn("DescOperario", "DescOperarioBloqueo")}), CType(Nothing, String))})
         Me.Grid.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
         MereNombreLayout.LayoutString = "<GridEXLayoutData><RootTable><Columns Collection=""true"">" & _
         "<Column0 ID=""IDCliente""><Caption>Cliente</Caption><DataMember>IDCliente</DataMember><EditType>NoEdit</EditType><Key>IDCliente</Key><Position>0</Position></Column0>" & _

@@ -434,7 +434,7 @@ Partial Public Class MntoClientes
         '
         'jngBancos
         '
-        Me.jngBancos.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDBanco", "Banco", "IDBanco", New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(New Cyrinex.Expertis.Engine.UI.ASSelectedColumn() {New Cyrinex.Expertis.Engine.UI.ASSelectedColumn("DescBanco", "DescBanco")}), Nothing)})
+        Me.jngBancos.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDBanco", "Banco", "IDBanco", New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(New Cyrinex.Expertis.Engine.UI.ASSelectedColumn() {New Cyrinex.Expertis.Engine.UI.ASSelectedColumn("DescBanco", "DescBanco")}), CType(Nothing, String))})
         jngBancos_DesignTimeLayout_Reference_0.Instance = CType(resources.GetObject("jngBancos_DesignTimeLayout_Reference_0.Instance"), Object)
         jngBancos_DesignTimeLayout.LayoutReferences.AddRange(New Janus.Windows.Common.Layouts.JanusLayoutReference() {jngBancos_DesignTimeLayout_Reference_0})
         jngBancos_DesignTimeLayout.LayoutString = resources.GetString("jngBancos_DesignTimeLayout.LayoutString")

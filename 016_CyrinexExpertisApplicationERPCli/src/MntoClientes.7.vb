@@ -62,7 +62,7 @@ Partial Public Class MntoClientes
 			' auxiliary digit count. For example, a count of 10 allows 10 characters in each
 			' box.
 			mstrIDEjercicio = ExpertisApp.ExecuteTask(Of Date, String)(AddressOf EjercicioContable.Predeterminado, Nothing)
-			mintDigitosAux = New EjercicioContable().GetNDigitosAuxiliar(mstrIDEjercicio)
+			mintDigitosAux = ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf EjercicioContable.GetNDigitosAuxiliar, mstrIDEjercicio)
 			AdvCCCliente.MaxLength = mintDigitosAux
 			AdvCCECliente.MaxLength = mintDigitosAux
 			AdvCCEGestionCobros.MaxLength = mintDigitosAux
@@ -317,7 +317,7 @@ Partial Public Class MntoClientes
 	End Sub
 
 	Protected Overridable Sub AccionRiesgoCliente()
-		Dim f As New RiesgoCliente
+		Dim f As New CommonClasses.RiesgoCliente
 		f.OpenForm(Me.fwiIDCliente.Text)
 	End Sub
 

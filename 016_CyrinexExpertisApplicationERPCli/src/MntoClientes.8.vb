@@ -269,7 +269,7 @@ Partial Public Class MntoClientes
                 ulCCEGestionCobros.Text = DescripcionCContable(mstrIDEjercicio, AdvCCEGestionCobros.Text)
                 ulblIDCCEfectosCartera.Text = DescripcionCContable(mstrIDEjercicio, AdvIDCCEfectosCartera.Text)
             End If
-            HabilitarMotivoNoAsegurado()
+            HabilitarControlesRiesgo()
         ElseIf strTab = "CuentasContables" Then
             If mContabilidad Then
                 ulCCAnticipo.Text = DescripcionCContable(mstrIDEjercicio, AdvCCAnticipo.Text)

@@ -212,7 +212,7 @@ Public Class frmAnalitica
         ' With no levels, the code is typed directly. The search looks in CentroCosteAnalitica and
         ' also returns DescCentroCoste.
         jsGrid.Columns("IDCentroCoste").EditType = Janus.Windows.GridEX.EditType.TextBox
-            jsGrid.AdvSearchColumns.Add("CentroCosteAnalitica", "IDCentroCoste", "IDCentroCoste", Nothing)
+            jsGrid.AdvSearchColumns.Add("CentroCosteAnalitica", "IDCentroCoste", "IDCentroCoste", CType(Nothing, Filter))
         Dim AddedColumn As New UI.ASSelectedColumn("DescCentroCoste", "DescCentroCoste")
          jsGrid.AdvSearchColumns(0).SelectedColumns.Add(AddedColumn)
 

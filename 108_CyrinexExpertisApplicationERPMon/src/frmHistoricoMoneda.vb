@@ -54,7 +54,7 @@ Public Class frmHistoricoMoneda
     ''' </summary>
     Private Sub gridHistoricoMoneda_Adding_UpdatingRecord(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles gridHistoricoMoneda.AddingRecord
         If Length(gridHistoricoMoneda.Value("Fecha")) = 0 OrElse Length(gridHistoricoMoneda.Value("CambioA")) = 0 OrElse Length(gridHistoricoMoneda.Value("CambioB")) = 0 Then
-            ExpertisApp.GenerateMessage("Fecha, {0} y {1} son datos obligatorios.", 0, 48, gridHistoricoMoneda.Columns("CambioA").Caption, gridHistoricoMoneda.Columns("CambioB").Caption)
+            ExpertisApp.GenerateMessage("Fecha, {0} y {1} son datos obligatorios.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, gridHistoricoMoneda.Columns("CambioA").Caption, gridHistoricoMoneda.Columns("CambioB").Caption)
             e.Cancel = True
             Exit Sub
         End If
@@ -64,9 +64,9 @@ Public Class frmHistoricoMoneda
         ' Only warns about the paired currency. The delete goes ahead because e.Cancel is never
         ' set.
         If gridHistoricoMoneda.Value("IDMoneda") = Me.mIDMonedaA Then
-            ExpertisApp.GenerateMessage("Está borrando un Cambio de la moneda {0}.{1}Revise el valor de {2} de la moneda {3}.", 0, 48, Me.mIDMonedaA, vbNewLine, gridHistoricoMoneda.Columns("CambioA").Caption, Me.mIDMonedaB)
+            ExpertisApp.GenerateMessage("Está borrando un Cambio de la moneda {0}.{1}Revise el valor de {2} de la moneda {3}.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, Me.mIDMonedaA, vbNewLine, gridHistoricoMoneda.Columns("CambioA").Caption, Me.mIDMonedaB)
         ElseIf gridHistoricoMoneda.Value("IDMoneda") = Me.mIDMonedaB Then
-            ExpertisApp.GenerateMessage("Está borrando un Cambio de la moneda {0}.{1}Revise el valor de {2} de la moneda {3}.", 0, 48, Me.mIDMonedaB, vbNewLine, gridHistoricoMoneda.Columns("CambioA").Caption, Me.mIDMonedaA)
+            ExpertisApp.GenerateMessage("Está borrando un Cambio de la moneda {0}.{1}Revise el valor de {2} de la moneda {3}.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, Me.mIDMonedaB, vbNewLine, gridHistoricoMoneda.Columns("CambioA").Caption, Me.mIDMonedaA)
         End If
     End Sub
 

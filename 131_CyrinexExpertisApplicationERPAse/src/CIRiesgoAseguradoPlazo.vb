@@ -140,7 +140,7 @@ Public Class CIRiesgoAseguradoPlazo
 
     Protected Overridable Sub advContable_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles advContable.Validated
         ' Depends on MaxLength and mstrEjercicioActual matching the current fiscal year.
-        Me.advContable.Text = Lornezo.Application.ERP.CommonClasses.CommonMembers.PuntoPorCero(Me.advContable.Text, Me.advContable.MaxLength, Me.mstrEjercicioActual)
+        Me.advContable.Text = CommonClasses.CommonMembers.PuntoPorCero(Me.advContable.Text, Me.advContable.MaxLength, Me.mstrEjercicioActual)
     End Sub
 
     Protected Overridable Sub cbxFecha_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxFecha.Validated

@@ -1,4 +1,4 @@
-Public Class MntoConversionGenerica
+Partial Public Class MntoConversionGenerica
     Inherits Cyrinex.Expertis.Engine.UI.GridMnto
 
     Public Sub New()

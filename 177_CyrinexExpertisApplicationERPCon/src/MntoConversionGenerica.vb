@@ -2,7 +2,7 @@ Option Compare Text
 Imports Cyrinex.Expertis.Business.Negocio
 
 
-Public Class MntoConversionGenerica
+Partial Public Class MntoConversionGenerica
 
     Private Sub MntoConversionGenerica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         'cargamos el grid

@@ -1,0 +1,9 @@
+-- 108 Moneda: the euro (internal currency A) and the US dollar (B), a pound, and a dated rate of the dollar.
+INSERT INTO tbmaestromoneda (idmoneda, descmoneda, abreviatura, codigoiso, cambioa, cambiob, fechacambio, ndecimalesimp, ndecimalesprec)
+VALUES ('EUR', 'Euro', '€', 'EUR', 1, 1.1, '2024-01-02', 2, 4), ('USD', 'Dólar USA', '$', 'USD', 0.9, 1, '2024-01-02', 2, 4),
+       ('GBP', 'Libra esterlina', '£', 'GBP', 1.15, 1.27, '2024-01-02', 2, 4)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbparametro (idparametro, descparametro, valor) VALUES ('MONINTA', 'Moneda interna A', 'EUR'), ('MONINTB', 'Moneda interna B', 'USD')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbhistoricomoneda (idmoneda, fecha, "año", mes, cambioa, cambiob) VALUES ('USD', '2024-01-02', 2024, 1, 0.9, 1)
+ON CONFLICT DO NOTHING;

@@ -1,0 +1,1 @@
+INSERT INTO tbmaestroconcepto (idconcepto, descconcepto) VALUES ('ALQ', 'Alquiler'), ('MAT', 'Materiales');
