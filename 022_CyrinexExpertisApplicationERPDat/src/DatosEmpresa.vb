@@ -51,7 +51,7 @@ Public Class DatosEmpresa
         Dim BusC As New Negocio.DatosEmpresa()
         ' Only the first row is read, so the table must hold at least one row or Rows(0)
         ' throws.
-        DtLogos = BusC.Filter(Nothing, Nothing, Nothing)
+        DtLogos = BusC.Filter()
         Dim StrTitulo As String = String.Empty
 
         For i As Integer = 0 To 6

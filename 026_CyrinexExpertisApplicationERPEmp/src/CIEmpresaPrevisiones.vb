@@ -55,7 +55,7 @@ Public Class CIEmpresaPrevisiones
         Cyrinex.Expertis.Application.ERP.CommonClasses.General.LoadFormatosEstadoVenta(Grid1)
         ' All sales states are loaded once and used to map each enum value to its IDEstadoVenta
         ' for formatting.
-        mdtEstadosVenta = New CRMEstadoVenta().Filter(Nothing, Nothing, Nothing)
+        mdtEstadosVenta = New CRMEstadoVenta().Filter()
     End Sub
 
 #End Region

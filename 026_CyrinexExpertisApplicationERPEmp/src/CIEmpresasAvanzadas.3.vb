@@ -277,7 +277,7 @@ Partial Public Class CIEmpresasAvanzadas
 
     Private Sub GuardarInformacionMailsEnviadosPorPersona(ByVal log As LogProcess, ByVal dataCorreo As EmailInfo, ByVal dvPersonasMarcadas As DataView)
 
-        Dim Personas() As dataPersona = New dataPersona() {}
+        Dim Personas() As InformacionCorreoEnviadoPersona.dataPersona = New InformacionCorreoEnviadoPersona.dataPersona() {}
 
         For Each drvPersona As DataRowView In dvPersonasMarcadas
             Dim blnExiste As Boolean = True
@@ -294,7 +294,7 @@ Partial Public Class CIEmpresasAvanzadas
                 ' UBound of the empty starting array is -1, so the first pass gives a length
                 ' of 1. Each kept row grows the array by one.
                 ReDim Preserve Personas(UBound(Personas) + 1)
-                Personas(UBound(Personas)) = New dataPersona()
+                Personas(UBound(Personas)) = New InformacionCorreoEnviadoPersona.dataPersona()
                 Personas(UBound(Personas)).IDPersona = CInt(drvPersona.Row("IDPersona"))
                 Personas(UBound(Personas)).Email = CStr(drvPersona.Row("EmailPersonaContacto"))
             End If

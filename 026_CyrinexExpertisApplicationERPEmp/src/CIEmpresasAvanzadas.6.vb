@@ -255,12 +255,12 @@ Partial Public Class CIEmpresasAvanzadas
                         Case "IconoTexto"
                             ' Appending String.Empty turns a null note into "", so a row
                             ' without text is compared as empty.
-                            Dim strObservaciones As String = AbrirFormObservaciones(.Value(Of String)("Texto") & String.Empty)
+                            Dim strObservaciones As String = AbrirFormObservaciones(.Value("Texto") & String.Empty)
 
                             ' Option Compare Text applies here as well, so a note edited only
                             ' in letter case is not written back. The cell is written only
                             ' when the text really differs.
-                            If .Value(Of String)("Texto") & String.Empty <> strObservaciones Then
+                            If .Value("Texto") & String.Empty <> strObservaciones Then
                                 .SetValue("Texto", strObservaciones)
                             End If
                     End Select

@@ -105,8 +105,8 @@ Public Class CIInfoMailings
                         dlg.txtEmail.Text = grd.Value("Email") & String.Empty
                         dlg.txtAsunto.Text = grd.Value("Asunto") & String.Empty
                         dlg.txtMensaje.Text = grd.Value("Mensaje") & String.Empty
-                        dlg.txtPathAdjunto.Text = grd.Value("FicheroMensaje") & String.Empty
-                        dlg.txtPathFicheroMensaje.Text = grd.Value("FicheroAdjunto") & String.Empty
+                        dlg.txtPathAdjunto.Text = grd.Value("FicheroAdjunto") & String.Empty
+                        dlg.txtPathFicheroMensaje.Text = grd.Value("FicheroMensaje") & String.Empty
                         dlg.ShowDialog()
                 End Select
             End If

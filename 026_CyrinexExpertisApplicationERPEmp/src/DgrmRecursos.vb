@@ -83,7 +83,7 @@ Partial Public Class DgrmRecursos
     End Sub
 
     Private Sub FiltrarRecursos()
-        MDtRecursos = New Cyrinex.Expertis.Business.CRM.Recurso().Filter(Nothing, Nothing, Nothing)
+        MDtRecursos = New Cyrinex.Expertis.Business.CRM.Recurso().Filter()
         MDtRecursos.DefaultView.Sort = "IDRecurso"
     End Sub
 

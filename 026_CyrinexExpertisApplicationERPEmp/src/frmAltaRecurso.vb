@@ -55,7 +55,7 @@ Public Class frmAltaRecurso
     Private Sub LoadDatos()
         Select Case MModo
 
-            Case CIGestionRecursos.EnumModo.Insertar
+            Case CIGestionRecursos.EnumModo.Alta
                 ' An unset Date field holds Nothing (the minimum date), so a caller that never set
                 ' Fecha gets today instead.
                 If Expertis.Engine.Global.Length(MFecha) > 0 AndAlso MFecha <> Nothing Then
@@ -72,7 +72,7 @@ Public Class frmAltaRecurso
                     AdvRecurso.Value = IDRecurso
                 End If
 
-                Dim objParam As New Lornezo.Business.General.Parametro
+                Dim objParam As New Cyrinex.Expertis.Business.General.Parametro
                 Dim IDTipoActividadCRM As String = objParam.TipoActividadCRM
                 Dim IDSituacionActividadCRM As String = objParam.SituacionActividadCRM
                 Dim IDEmpresaCRMInterna As String = objParam.CuentaCRMInterna
@@ -96,12 +96,12 @@ Public Class frmAltaRecurso
                 ' from the account description label.
                 TxtCuentaPublica.Text = Expertis.Engine.Global.Nz(ulbIDEmpresa.Text, String.Empty)
 
-            Case CIGestionRecursos.EnumModo.Modificar
+            Case CIGestionRecursos.EnumModo.Modif
                 ' SaveData in Modificar writes back through MDtEmpAct and MDtEmpRec, so
                 ' DatosRecurso must be set for a save to work.
                 If Not DrRecurso Is Nothing Then
-                    MDtEmpAct = New Lornezo.Business.CRM.EmpresaActividad().SelOnPrimaryKey(DrRecurso.Item("IDActividad"))
-                    MDtEmpRec = New Lornezo.Business.CRM.EmpresaRecursoActividad().SelOnPrimaryKey(DrRecurso.Item("IDActividadRecurso"))
+                    MDtEmpAct = New Cyrinex.Expertis.Business.CRM.EmpresaActividad().SelOnPrimaryKey(DrRecurso.Item("IDActividad"))
+                    MDtEmpRec = New Cyrinex.Expertis.Business.CRM.EmpresaRecursoActividad().SelOnPrimaryKey(DrRecurso.Item("IDActividadRecurso"))
                     advIDOperario.Value = DrRecurso.Item("IDOperario")
                     cbxFecha.Value = DrRecurso.Item("Fecha")
                     cbxHora.Value = DrRecurso.Item("Hora")
@@ -164,13 +164,13 @@ Public Class frmAltaRecurso
     ''' loaded in LoadDatos.
     ''' </summary>
     Private Sub SaveData()
-        Dim mEmpresaActividad As New Lornezo.Business.CRM.EmpresaActividad
-        Dim mEmpresaRecursoActividad As New Lornezo.Business.CRM.EmpresaRecursoActividad
+        Dim mEmpresaActividad As New Cyrinex.Expertis.Business.CRM.EmpresaActividad
+        Dim mEmpresaRecursoActividad As New Cyrinex.Expertis.Business.CRM.EmpresaRecursoActividad
         Dim dt As DataTable
         Dim dtRec As DataTable
         Select Case MModo
 
-            Case CIGestionRecursos.EnumModo.Insertar
+            Case CIGestionRecursos.EnumModo.Alta
                 dt = mEmpresaActividad.AddNewForm
                 dt.Rows(0).Item("IDOperario") = advIDOperario.Value
                 dt.Rows(0).Item("Fecha") = cbxFecha.Value
@@ -198,7 +198,7 @@ Public Class frmAltaRecurso
                 dtRec.Rows(0).Item("NumPersonas") = ntxNumPersonas.Value
                 mEmpresaRecursoActividad.Update(dtRec)
 
-            Case CIGestionRecursos.EnumModo.Modificar
+            Case CIGestionRecursos.EnumModo.Modif
                 MDtEmpAct.Rows(0).Item("IDOperario") = advIDOperario.Value
                 MDtEmpAct.Rows(0).Item("Fecha") = cbxFecha.Value
                 MDtEmpAct.Rows(0).Item("Hora") = cbxHora.Value

@@ -166,7 +166,7 @@ Public Class JobViewer
         ' Find needs the view sorted by Value. A code with no entry shows as an empty string.
         EnumD.EnumView.Sort = "Value"
         Dim row As Integer = EnumD.EnumView.Find(Value)
-        If row >= 0 Then Return CType(EnumD.EnumView(row)("Text"), String)
+        If row >= 0 Then Return CType(EnumD.EnumView.Item(row)("Text"), String)
         Return String.Empty
     End Function
 

@@ -58,7 +58,7 @@ Public Class FrmCopiaCalendarioCentro
     Private Sub CargarSecciones()
         Dim ObjTbl As DataTable
         ' Filter with no arguments loads every section into the combo.
-        ObjTbl = New Business.Produccion.Seccion().Filter(Nothing, Nothing, Nothing)
+        ObjTbl = New Business.Negocio.Seccion().Filter()
         Me.CmbSeccion.DataSource = ObjTbl
     End Sub
 

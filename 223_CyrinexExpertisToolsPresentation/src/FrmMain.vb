@@ -8,6 +8,8 @@ Public Class FrmMain
     Dim MActionNumber As Integer
     Dim MBlnParar As Boolean = False
     Dim MReset As New FrmResetClose
+    ' Whether the program opened its own session (started on its own, not from the Shell).
+    Dim MSesionPropia As Boolean
 
 #End Region
 
@@ -15,7 +17,10 @@ Public Class FrmMain
 
     Private Function LoadStart() As Boolean
 
-        Return Expertis.Engine.UI.ExpertisApp.Open(True, Expertis.Engine.SessionInfo.All, True, True)
+        ' Opened from the Shell, the program works in the Shell's session; on its own it opens one.
+        If Expertis.Engine.UI.ExpertisApp.Token IsNot Nothing Then Return True
+        MSesionPropia = Expertis.Engine.UI.ExpertisApp.Open(True, Expertis.Engine.SessionInfo.All, True, True)
+        Return MSesionPropia
 
     End Function
 
@@ -514,7 +519,7 @@ Public Class FrmMain
     ''' </summary>
     Private Sub FrmMain_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
 
-        Expertis.Engine.UI.ExpertisApp.CloseSession()
+        If MSesionPropia Then Expertis.Engine.UI.ExpertisApp.CloseSession()
 
     End Sub
 

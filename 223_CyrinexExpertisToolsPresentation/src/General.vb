@@ -17,6 +17,11 @@ Public Class General
         PPSX = 2
         Flash = 3
         Task = 4
+        ' The names the actions' editor (FrmActions, CtrlAction) gives them.
+        Video = Movie
+        PowerPoint = PPSX
+        Citas = Task
+        Agenda = Task
     End Enum
     Public Shared MyDirectory As String
 
