@@ -25,6 +25,8 @@ Public Class CIPendientePorArticulo
         InitializeComponent()
 
         'Agregar cualquier inicialización después de la llamada a InitializeComponent()
+        ' The form queries as it opens, before Load, and the query needs the default warehouse.
+        Me.LoadAlmPred()
 
     End Sub
     Private Sub LoadAlmPred()

@@ -283,7 +283,9 @@ Handles Grid.CheckingRecord
         ' Only checking is validated; unchecking never is. The checks run in order: client, item
         ' for that client, then warehouse. The first block found cancels the check and skips the
         ' rest, so each row sets at most one error flag.
-        If e.CheckState = CheckStates.Checked Then
+        ' The event carries the state before the click (CheckRecord raises it with UnChecked for a
+        ' line being ticked).
+        If e.CheckState = CheckStates.UnChecked Then
 
             oCli = New Cliente
             oAlm = New Almacen

@@ -13,6 +13,8 @@ Public Class CIDesajusteStock
         'Agregar cualquier otra inicialización después de la llamada a InitializeComponent
 
         ExecuteActions.Visible = Janus.Windows.UI.InheritableBoolean.False
+        ' The form queries as it opens, before Load: the lots view is the one chosen by then.
+        optLotes.Checked = True
 
     End Sub
 
@@ -21,7 +23,7 @@ Public Class CIDesajusteStock
     Private Sub Inventarios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'cargamos el combo......
         cboInventariados.DataSource = New EnumData("enumBoolean")
-        cboInventariados.Value = 2
+        cboInventariados.Value = enumBoolean.Todos
         optLotes.Checked = True
         StockDesde.Value = Nothing
         StockHasta.Value = Nothing
@@ -47,9 +49,9 @@ Public Class CIDesajusteStock
         e.Filter.Add("FechaUltimoInventario", FilterOperator.LessThanOrEqual, Me.FechaHasta.Value, FilterType.DateTime)
         e.Filter.Add("StockAlmacen", FilterOperator.GreaterThanOrEqual, StockDesde.Value, FilterType.Numeric)
         e.Filter.Add("StockAlmacen", FilterOperator.LessThanOrEqual, StockHasta.Value, FilterType.Numeric)
-        ' 2 leaves the inventoried status unfiltered; 1 filters on True and any other value on
+        ' Todos leaves the inventoried status unfiltered; 1 filters on True and any other value on
         ' False.
-        If cboInventariados.Value <> 2 Then
+        If cboInventariados.Value <> enumBoolean.Todos Then
             e.Filter.Add("Inventariado", FilterOperator.Equal, (cboInventariados.Value = 1), FilterType.Boolean)
         End If
 
@@ -66,7 +68,7 @@ Public Class CIDesajusteStock
     End Sub
 
     Private Sub Inventarios_FilterCleared(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FilterCleared
-        cboInventariados.Value = 2
+        cboInventariados.Value = enumBoolean.Todos
         optLotes.Checked = mLotesChecked
         ' Keeps exactly one of the two options checked after restoring.
         optSeries.Checked = Not optLotes.Checked
