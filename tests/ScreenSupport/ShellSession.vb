@@ -65,11 +65,24 @@ Public NotInheritable Class ShellSession
 
     ''' <summary>Closes the Shell's open programs.</summary>
     Public Shared Sub CloseForms()
-        For Each child As Form In mShell.MdiChildren
-            child.Close()
-            child.Dispose()
-        Next
-        Application.DoEvents()
+        ' A screen left with changes asks whether to keep them: the answer is No, as a test that
+        ' failed half-way leaves its changes behind.
+        Dim responder As New Timer With {.Interval = 200}
+        AddHandler responder.Tick, Sub()
+                                       Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                       If f IsNot Nothing Then f.DialogResult = DialogResult.No
+                                   End Sub
+        responder.Start()
+        Try
+            For Each child As Form In mShell.MdiChildren
+                child.Close()
+                child.Dispose()
+            Next
+            Application.DoEvents()
+        Finally
+            responder.Stop()
+            responder.Dispose()
+        End Try
     End Sub
 
     Private Shared Sub SetShared(ByVal type As Type, ByVal name As String, ByVal value As Object)
