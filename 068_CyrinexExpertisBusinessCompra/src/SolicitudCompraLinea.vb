@@ -228,7 +228,7 @@ Public Class SolicitudCompraLinea
     ''' the new state is Cerrada or Cancelada, e.g. 4 processed plus 3 marked gives 7. Both
     ''' columns must hold numbers.
     ''' </summary>
-    <Task()> Public Shared Sub ActualizarSolicitudCompraLinea(ByVal data As DataSolicitud, ByVal services As ServiceProvider)
+    <Task()> Public Shared Function ActualizarSolicitudCompraLinea(ByVal data As DataSolicitud, ByVal services As ServiceProvider) As DataTable
         If data.dt IsNot Nothing AndAlso data.dt.Rows.Count > 0 Then
             For Each r As DataRow In data.dt.Rows
                 r("Estado") = data.Estado
@@ -241,7 +241,8 @@ Public Class SolicitudCompraLinea
             data.dt.TableName = "SolicitudCompraLinea"
             UpdateTable(data.dt)
         End If
-    End Sub
+        Return data.dt
+    End Function
 
 
 End Class

@@ -3,7 +3,7 @@
 ''' invoicing fills, one row a customer, with its granted and live risk, what it has pending to
 ''' bill, what is left of it and whether it is exceeded).
 ''' </summary>
-Public Class ClienteAnalisisRiesgo
+Partial Public Class ClienteAnalisisRiesgo
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbClienteAnalisisRiesgo"
     Public Sub New()

@@ -209,7 +209,7 @@ Public Class PedidoVentaAnalitica
     End Sub
 End Class
 
-Public Class PedidoCompraCabecera
+Partial Public Class PedidoCompraCabecera
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbPedidoCompraCabecera"
     Public Sub New()

@@ -79,6 +79,8 @@ Public Enum EstadoStock
     ''' <summary>The maintenance lines' names: a line whose movement was made, and a failed one.</summary>
     ConMovimiento = Actualizado
     [Error] = Erroneo
+    ''' <summary>The warehouse terminal's name for a failed movement.</summary>
+    ERROR_ = Erroneo
     ''' <summary>The project material lines' names: a movement made, and an article that keeps no stock.</summary>
     Ok = Actualizado
     Info = NoGestionadoStock

@@ -1,5 +1,5 @@
 ''' <summary>Sales promotions (tbPromocionCabecera: IDPromocion, DescPromocion, FechaDesde, FechaHasta) the customers take part in (ClientePromocion).</summary>
-Public Class PromocionCabecera
+Partial Public Class PromocionCabecera
     Inherits BusinessHelper
     Private Const cnEntidad As String = "tbPromocionCabecera"
     Public Sub New()

@@ -21,7 +21,7 @@ Public Class MRPProduccionDataContext
 	End Sub
 	
 	Public Sub New(ByVal connection As String)
-		MyBase.New(connection, mappingSource)
+		MyBase.New(Utilidades.Conexion(connection), mappingSource)
         Me.CommandTimeout = 0
 	End Sub
 	

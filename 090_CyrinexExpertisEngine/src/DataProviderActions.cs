@@ -36,7 +36,11 @@ namespace Cyrinex.Expertis.Engine
         // the record shown again after its changes are cancelled (Cancel).
         New = NewRecord, Find = 11, Cancel = 12,
         // The company data screen's first (and only) record.
-        FindFirst = GoFirst
+        FindFirst = GoFirst,
+        // The availability screens' rows of a query they ran themselves.
+        Query = All,
+        // ... and the purchase request screen's reload of a request under a filter it gives.
+        Filter = All
 			}
 			#endregion
 }

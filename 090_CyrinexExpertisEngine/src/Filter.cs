@@ -589,6 +589,20 @@ namespace Cyrinex.Expertis.Engine
 		}
 
 		/// <summary>
+		/// A BETWEEN of the type of its values (the planning calendar's dates, 079): dates as
+		/// DateTime, booleans, guids and strings as theirs, anything else as Numeric.
+		/// </summary>
+		public BetweenFilterItem(string field, object value1, object value2)
+			: this(field, value1, value2,
+				value1 is DateTime ? FilterType.DateTime
+				: value1 is bool ? FilterType.Boolean
+				: value1 is Guid ? FilterType.Guid
+				: value1 is string ? FilterType.String
+				: FilterType.Numeric, true)
+		{
+		}
+
+		/// <summary>
 		/// Crear un nuevo filtro between con unos valores desde hasta del mismo tipo indicado.
 		/// </summary>
 		/// <param name="field">campo a usar en el filtro</param>

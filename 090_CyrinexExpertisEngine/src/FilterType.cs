@@ -36,7 +36,9 @@ namespace Cyrinex.Expertis.Engine
         // ... and the customer risk history's Like for a text value.
         Like = String,
         // ... and the online questions' consultation DateInterval for a bound of a date range.
-        DateInterval = DateTime
+        DateInterval = DateTime,
+        // ... and the stock price update's BooleanExact for a yes/no column compared as it is.
+        BooleanExact = Boolean
     }
     #endregion
 }

@@ -25,6 +25,11 @@ namespace Cyrinex.Expertis.Engine
         // The centre calendar's days, linked to the centre shown (Slave).
         Slave = ChildMode,
         // The customer's buyers dialog (FrmComprador), whose grid is read through the filter it is given.
-        Relational = NoRelation
+        Relational = NoRelation,
+        // The purchase request line's specifications dialog, whose grid is read through the filter it is given.
+        Reverse = NoRelation,
+        // The promotion's gifts grid, joined through LinkFields to the article line above it and
+        // requeried by hand when that line changes (Join).
+        Join = ChildMode
     }
 }

@@ -14,6 +14,8 @@ namespace Cyrinex.Expertis.Engine
         // ... and the activity resources dialog (the active record only).
         SingleRecord = ActiveRecord,
         // ... and the customer's buyers dialog (every record of its grid).
-        Data = AllRecords
+        Data = AllRecords,
+        // ... and the purchase request line's specifications dialog (the active record only).
+        NoRequery = ActiveRecord
     }
 }

@@ -58,11 +58,11 @@ Public Class BindingRow : Implements ICustomTypeDescriptor
     End Function
 
     Public Function GetEvents() As System.ComponentModel.EventDescriptorCollection Implements System.ComponentModel.ICustomTypeDescriptor.GetEvents
-        Return DirectCast(mDRV, ICustomTypeDescriptor).GetEvents
+        Return TypeDescriptor.GetEvents(mDRV)
     End Function
 
     Public Function GetEvents(ByVal attributes() As System.Attribute) As System.ComponentModel.EventDescriptorCollection Implements System.ComponentModel.ICustomTypeDescriptor.GetEvents
-        Return DirectCast(mDRV, ICustomTypeDescriptor).GetEvents(attributes)
+        Return TypeDescriptor.GetEvents(mDRV, attributes)
     End Function
 
     Public Function GetProperties() As System.ComponentModel.PropertyDescriptorCollection Implements System.ComponentModel.ICustomTypeDescriptor.GetProperties

@@ -16,4 +16,14 @@ Public Enum CheckFieldType
     Int = Numeric
     ' ... and the companies query's number of labels to print.
     MixedNotSaveReserve = Numeric
+    ' ... and the purchase screens' numeric entry columns: copies to print (Text), labels to
+    ' print (Number), the new price of an offer line (Txt).
+    Text = Numeric
+    Number = Numeric
+    Txt = Numeric
+    ' ... and the stock screens: the new average price typed in (TextField), the shipment lines'
+    ' entry columns (Date, Decimal).
+    TextField = Numeric
+    [Date] = [DateTime]
+    [Decimal] = Numeric
 End Enum

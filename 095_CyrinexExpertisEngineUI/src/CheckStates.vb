@@ -4,4 +4,6 @@
 Public Enum CheckStates
     UnChecked = 0
     Checked = 1
+    ' The purchase order printing's spelling of Checked.
+    Cheked = Checked
 End Enum

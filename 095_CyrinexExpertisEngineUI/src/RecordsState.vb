@@ -40,4 +40,16 @@ Public Enum RecordsState
     Normal = Saved
     ' ... and the online questions' consultation, whose results are shown with no pending changes (NoEditable).
     NoEditable = Saved
+    ' ... and the availability screens' rows of a query they filled themselves (ReadingOk, Locking).
+    ReadingOk = Saved
+    Locking = Saved
+    ' ... and the courses' promotions list (105), read again after its rows were written one by one
+    ' (NewList).
+    NewList = Saved
+    ' ... and the dashboard screen (161): a configuration shown or none yet, with no pending change
+    ' (Any), and a new configuration being designed (Added).
+    Any = Initialize
+    Added = [New]
+    ' ... and the receipt labels screen (171): its rows shown, with no pending change (Browsing).
+    Browsing = Saved
 End Enum

@@ -6,4 +6,6 @@ Public Enum ReportExportDestinationType
     DiskFile
     Mail
     Printer
+    ' The purchase offers' name for a file on disk.
+    Disk = DiskFile
 End Enum

@@ -11,4 +11,6 @@ Public Enum ReportExportFormatType
     RTF = 2
     WordForWindows = 3
     ExcelRecord = 8
+    ' The purchase order printing's and offers' name for PDF.
+    PortableDocFormat = PDF
 End Enum

@@ -812,6 +812,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         MovimientoConsumo = tmSalFabrica
         TransferenciaEntrada = tmEntTransferencia
         TransferenciaSalida = tmSalTransferencia
+        ' The lot traceability's names: the delivery notes in and out, and the start (consumption)
+        ' and end (output) of a production phase.
+        AlbaranCompra = tmEntAlbaranCompra
+        AlbaranVenta = tmSalAlbaranVenta
+        InicioFase = tmSalFabrica
+        FinalFase = tmEntFabrica
+        ' The warehouse terminal's name for a movement whose kind it leaves to the process (the inventory
+        ' posts it as Inventario).
+        NoIndefinido = -1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -875,6 +884,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ExpAlmacen
         SolicitudTransferencia
         ExpSolicitudTransferencia
+        ' The planning processes' (079) names for the plan's origins.
+        OrdenFabricacion = Ordenes
+        PedidoCompra = ComprasenCurso
+        ProgramacionCompras = ProgramasCompras
+        PedidoVenta = Pedidos
+        pvcPedido = Pedidos
+        ProgramaVenta = Programas
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1021,6 +1037,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Unidades = 1
         Millares = 1000
         Millones = 1000000
+        ' The chart screens' (161) name for thousands.
+        Miles = Millares
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1707,6 +1725,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PorOT = omACalculoRiesgoPorObra
         Trabajo = omACalculoRiesgoPorObra
         PorCliente = omACalculoRiesgoPorCliente
+        ' ... and the customers' risk query's (115) recalculation: the risk analysis of each
+        ' customer, in the layout of tbClienteAnalisisRiesgo.
+        TodosClientes = omACalculoRiesgoPorObra
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

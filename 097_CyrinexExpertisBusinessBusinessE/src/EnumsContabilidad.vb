@@ -239,6 +239,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' ... and the advanced companies query's (Robinson list not filtered).
         enumBNinguno = NoInicializado
         NotDefined = NoInicializado
+        ' ... and the customers' risk and block query's (115: no filter).
+        None = NoInicializado
         Falso = No
         Negativo = No
         Positivo = Si

@@ -34,19 +34,35 @@ namespace Cyrinex.Expertis.Business.BusinessEnum
         Spline = 9,
         StackedArea = 12,
         StackedBar = 11,
-        StackedColumn = 10
+        StackedColumn = 10,
+        // The chart screens' (161) names: a pie, bars (columns), a time line, bars with their legend,
+        // a series (the chart list's new rows: columns), and no type (a cleared chart).
+        Pastel = Pie,
+        Barras = Column,
+        LineaDeTiempo = Line,
+        MultiBarraLegend = Column,
+        tgSerie = Column,
+        Ninguno = -1
     }
 
     public enum enumTipoRegistro
     {
         TipoGrafico = 0,
-        TipoGrid = 1
+        TipoGrid = 1,
+        // The chart screens' (161) names for a chart of the user's own (the only kind the chart list runs).
+        NoDefault = TipoGrafico,
+        Personalizado = TipoGrafico
     }
 
     public enum enumTipoSentencia
     {
         SentenciaMDX = 0,
-        SentenciaSQL = 1
+        SentenciaSQL = 1,
+        // The chart screens' (161) names: an MDX instruction, an SQL instruction, and the chart list's
+        // default for a new row (a statement run on the database: SQL).
+        Instruccionmdx = SentenciaMDX,
+        Instruccinsql = SentenciaSQL,
+        tsStore = SentenciaSQL
     }
 
 }

@@ -177,6 +177,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         pclparcservido
         pclservido
         pclCerrado
+        ' The availability screen's name for a line closed before it was received in full.
+        Anulado = pclCerrado
     End Enum
 
     Public Enum enumpvlEstado
@@ -187,6 +189,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The scheduler viewer's names: an order line still to serve, and one still a quote.
         Pedido = pvlPedido
         Presupuesto = 4
+        ' The availability screen's name for a line served in full.
+        Servido = pvlServido
     End Enum
 
     Public Enum enumpvcEstado
@@ -198,6 +202,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         pvcBaja
         pvcMedia
         pvcAlta
+        ' The production planning's (079) name for the priority of the orders it creates: the
+        ' normal one.
+        Y = pvcMedia
     End Enum
 
     Public Enum enumtaTipoAnalitica
@@ -259,6 +266,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' and the frozen average value.
         Inventario = taPrecioEstandar
         Valor_medio__Congelado_ = taPrecioMedio
+        ' The stock price update's name for the standard price.
+        PrecioEstandar = taPrecioEstandar
     End Enum
 
     ''' <summary>
@@ -305,6 +314,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumscEstTramitado = 1
         Cancelada = 3
         Cerrada = 4
+        ' The request screens' names: a line not yet dealt with (Sgestionar), a closed one
+        ' (Finalizado), and every state (TODOS, no filter).
+        Sgestionar = 0
+        Finalizado = 4
+        TODOS = scNinguno
     End Enum
 
     Public Enum enumprtTipoParametro
@@ -345,6 +359,24 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Enumerados = prtEnumerado
         Entidad = prtEntidad
         Memo = 7
+        ' ... and the chart screens' (161) filter field types: yes/no, text, date, a whole number,
+        ' an amount, an entity's value (chosen through an advanced search), an enumeration, and an
+        ' hour, for which no filter box is offered.
+        prtTipoLogico = prtBoolean
+        prtLogico = prtBoolean
+        prtTipoTexto = prtString
+        prtTexto = prtString
+        prtTipoFecha = prtDate
+        prtFecha = prtDate
+        prtTipoNumerico = prtInteger
+        prtEntero = prtInteger
+        prtTipoImporte = prtDouble
+        prtMoneda = prtDouble
+        prtTipoFormularioIcono = prtEntidad
+        prtId = prtEntidad
+        tpPorEntidad = prtEntidad
+        tpPorEnumerado = prtEnumerado
+        prtTipoHora = 8
     End Enum
 
     Public Enum enumrControlProduccion

@@ -210,7 +210,7 @@ Public Class CIEvaluacionDesempeno
     Private Sub UiCommandManager1_CommandClick(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles UiCommandManager1.CommandClick
         Select Case e.Command.Key
             Case "Print2"
-                Dim Report As New Report()
+                Dim Report As New Infragistics.Windows.Reporting.Report()
 
                 Dim section1 As New EmbeddedVisualReportSection(CtrlGraficoEval1.CtrlGraphic1.ChartGraphic)
 

@@ -100,7 +100,7 @@ Public Class CtrlMgrGrid
         If StrOptions.IndexOf("<IDGrafico>") <> -1 Then StrID = StrOptions.Substring(StrOptions.IndexOf("<IDGrafico>") + 11, StrOptions.IndexOf("</IDGrafico>") - (StrOptions.IndexOf("<IDGrafico>") + 11))
         Dim StrEntidad As String = String.Empty
         If StrOptions.IndexOf("<Entidad>") <> -1 Then StrEntidad = StrOptions.Substring(StrOptions.IndexOf("<Entidad>") + 9, StrOptions.IndexOf("</Entidad>") - (StrOptions.IndexOf("<Entidad>") + 9))
-        Dim StrArea As String = String.Empty
+        Dim StrArea As String = Nothing
         If StrOptions.IndexOf("<AreaGrafico>") <> -1 Then StrArea = StrOptions.Substring(StrOptions.IndexOf("<AreaGrafico>") + 13, StrOptions.IndexOf("</AreaGrafico>") - (StrOptions.IndexOf("<AreaGrafico>") + 13))
         Dim Contador As Integer = 0
         Dim ContadorOrder As Integer = 0

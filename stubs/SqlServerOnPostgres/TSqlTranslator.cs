@@ -209,6 +209,7 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
             tokens = RewriteTop(tokens);
             tokens = RewriteOrderBy(tokens);
             tokens = RewriteExec(tokens);
+            tokens = RewriteDelete(tokens);
             return Join(tokens);
         }
 
@@ -626,7 +627,8 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
         }
 
         /// <summary>
-        /// EXEC name a, b / EXEC name @p = a -> SELECT * FROM name(a, b) / name(p => a).
+        /// EXEC name a, b / EXEC name @p = a -> SELECT * FROM name(a, b) / name(p => a); EXEC @r = name ...
+        /// as EXEC name ....
         /// </summary>
         private static List<Token> RewriteExec(List<Token> tokens)
         {
@@ -637,6 +639,15 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
                 if (previous >= 0 && !tokens[previous].IsSymbol(";")) continue;
                 int nameIndex = NextSignificant(tokens, i);
                 if (nameIndex < 0) continue;
+                // LINQ to SQL's call of a procedure: EXEC @RETURN_VALUE = name @p = a, ... (the return
+                // value is not given back).
+                if (tokens[nameIndex].Kind == TokenKind.Parameter)
+                {
+                    int eq = NextSignificant(tokens, nameIndex);
+                    if (eq < 0 || !tokens[eq].IsSymbol("=")) continue;
+                    nameIndex = NextSignificant(tokens, eq);
+                    if (nameIndex < 0) continue;
+                }
                 Token name = tokens[nameIndex];
                 if (name.Kind != TokenKind.Word && name.Kind != TokenKind.Quoted) continue;
                 int end = tokens.Count;
@@ -670,6 +681,25 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
                 call.Add(new Token(TokenKind.Symbol, ")"));
                 tokens.RemoveRange(i, end - i);
                 tokens.InsertRange(i, call);
+            }
+            return tokens;
+        }
+
+        /// <summary>
+        /// DELETE name WHERE ... (SQL Server's FROM left out) at the start of a statement -> DELETE FROM
+        /// name WHERE ....
+        /// </summary>
+        private static List<Token> RewriteDelete(List<Token> tokens)
+        {
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                if (!tokens[i].IsWord("delete")) continue;
+                int previous = PreviousSignificant(tokens, i);
+                if (previous >= 0 && !tokens[previous].IsSymbol(";")) continue;
+                int next = NextSignificant(tokens, i);
+                if (next < 0 || tokens[next].IsWord("from")) continue;
+                if (tokens[next].Kind != TokenKind.Word && tokens[next].Kind != TokenKind.Quoted && tokens[next].Kind != TokenKind.Bracketed) continue;
+                tokens.Insert(next, new Token(TokenKind.Word, "FROM "));
             }
             return tokens;
         }

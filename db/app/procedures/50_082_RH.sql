@@ -109,21 +109,21 @@ $$;
 -- A named survey for a customer, a supplier or a CRM company.
 CREATE OR REPLACE FUNCTION sp_generarencuestascliente(p_idtipoencuesta varchar, p_fecha timestamp, p_objetivo varchar,
                                                       p_idcliente varchar, p_idaccion integer)
-RETURNS void
+RETURNS integer
 LANGUAGE sql AS $$
     SELECT rh_nuevaencuesta(p_idtipoencuesta, p_fecha, p_objetivo, NULL, NULL, p_idaccion, NULL, p_idcliente, NULL, NULL, false);
 $$;
 
 CREATE OR REPLACE FUNCTION sp_generarencuestasproveedor(p_idtipoencuesta varchar, p_fecha timestamp, p_objetivo varchar,
                                                         p_idproveedor varchar, p_idaccion integer)
-RETURNS void
+RETURNS integer
 LANGUAGE sql AS $$
     SELECT rh_nuevaencuesta(p_idtipoencuesta, p_fecha, p_objetivo, NULL, NULL, p_idaccion, NULL, NULL, p_idproveedor, NULL, false);
 $$;
 
 CREATE OR REPLACE FUNCTION sp_generarencuestascuenta(p_idtipoencuesta varchar, p_fecha timestamp, p_objetivo varchar,
                                                      p_idcuenta varchar, p_idaccion integer)
-RETURNS void
+RETURNS integer
 LANGUAGE sql AS $$
     SELECT rh_nuevaencuesta(p_idtipoencuesta, p_fecha, p_objetivo, NULL, NULL, p_idaccion, NULL, NULL, NULL, p_idcuenta, false);
 $$;

@@ -362,9 +362,18 @@ CREATE VIEW "vCIClientesRiesgoBloqueoCltes" AS
            COALESCE(r."PdteFacturas", 0) AS "PdteFacturas",
            COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0) AS "RiesgoConsumido",
            COALESCE(c."RiesgoConcedido", 0) - (COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0)) AS "RiesgoDisponible",
-           (COALESCE(c."Riesgo", false) AND COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0) > COALESCE(c."RiesgoConcedido", 0)) AS "RiesgoSuperado"
+           (COALESCE(c."Riesgo", false) AND COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0) > COALESCE(c."RiesgoConcedido", 0)) AS "RiesgoSuperado",
+           -- ... and what 115's CIBloqueoCltes reads: the block's operator, the risk left to use
+           -- (none without risk control) and whether it is exceeded (1) or not (0).
+           o."DescOperario" AS "DescOperarioBloqueo",
+           CASE WHEN COALESCE(c."Riesgo", false)
+                THEN COALESCE(c."RiesgoConcedido", 0) - (COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0))
+                ELSE 0 END AS "PorAplicar",
+           CASE WHEN COALESCE(c."Riesgo", false) AND COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0) > COALESCE(c."RiesgoConcedido", 0)
+                THEN 1 ELSE 0 END AS "Excedido"
       FROM "tbMaestroCliente" c
-      LEFT JOIN "vNegClienteRiesgo" r ON r."IDCliente" = c."IDCliente";
+      LEFT JOIN "vNegClienteRiesgo" r ON r."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = c."IDOperarioBloqueo";
 
 -- The commercial query of a customer: its offers' lines and what they were ordered as, and its offers.
 CREATE VIEW "VfrmClientesConsultaComerciales" AS

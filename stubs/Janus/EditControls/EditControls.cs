@@ -57,6 +57,12 @@ namespace Janus.Windows.EditControls
         public object CheckedValue { get; set; } = true;
         public object UncheckedValue { get; set; } = false;
         public object IndeterminatedValue { get; set; } = DBNull.Value;
+        /// <summary>Where the text stands in the control's width (near, centred, far): WinForms' TextAlign.</summary>
+        public TextAlignment TextAlignment
+        {
+            get { return TextAlign == ContentAlignment.MiddleRight ? TextAlignment.Far : TextAlign == ContentAlignment.MiddleCenter ? TextAlignment.Center : TextAlignment.Near; }
+            set { TextAlign = value == TextAlignment.Far ? ContentAlignment.MiddleRight : value == TextAlignment.Center ? ContentAlignment.MiddleCenter : ContentAlignment.MiddleLeft; }
+        }
         public object BindableValue
         {
             get { return CheckState == CheckState.Checked ? CheckedValue : CheckState == CheckState.Indeterminate ? IndeterminatedValue : UncheckedValue; }

@@ -1502,6 +1502,7 @@ namespace Janus.Windows.GridEX
             ApplyStyle(e.CellStyle, row.RowStyle);
             var cellObj = row.Cells[c];
             ApplyStyle(e.CellStyle, cellObj.FormatStyle);
+            if (cellObj.ShownText != null) { e.Value = cellObj.ShownText; e.FormattingApplied = true; }
             if (!string.IsNullOrEmpty(cellObj.ToolTipText)) dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = cellObj.ToolTipText;
         }
 

@@ -105,8 +105,10 @@ namespace Janus.Windows.GridEX
         public GridEXRow Row { get { return row; } }
         public GridEXColumn Column { get { return column; } }
         public object Value { get { return row.GetValue(column); } set { row.SetValue(column, value); } }
-        /// <summary>The value as shown: value-list text or the value formatted with the column's format string.</summary>
-        public string Text { get { return row.GridEX.FormatCellText(column, Value); } }
+        /// <summary>The value as shown: value-list text or the value formatted with the column's format string;
+        /// a text set while the row is formatted (FormattingRow) is shown instead of the value.</summary>
+        public string Text { get { return ShownText ?? row.GridEX.FormatCellText(column, Value); } set { ShownText = value; } }
+        internal string ShownText;
         public bool DataChanged
         {
             get

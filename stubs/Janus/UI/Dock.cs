@@ -77,6 +77,19 @@ namespace Janus.Windows.UI.Dock
         /// <summary>An auto-hidden panel that is shown (slid out) at the moment.</summary>
         public bool AutoHideActive { get; set; }
         public Image Image { get; set; }
+        Icon icon;
+        /// <summary>The panel's icon: it becomes the panel's image and is drawn in its caption bar (at its right end, clear of the text).</summary>
+        public Icon Icon
+        {
+            get { return icon; }
+            set
+            {
+                icon = value;
+                Image = value?.ToBitmap();
+                caption.Image = Image;
+                caption.ImageAlign = ContentAlignment.MiddleRight;
+            }
+        }
         public int ImageIndex { get; set; } = -1;
         public PanelImageAlignment ImageAlignment { get; set; }
         public PanelDockState DockState { get; set; } = PanelDockState.Docked;
