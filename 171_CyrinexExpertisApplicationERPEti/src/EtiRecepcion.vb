@@ -196,7 +196,7 @@ Public Class EtiRecepcion
 
         ' Company details come from the first returned row only. If no row comes back, the company
         ' columns stay DBNull.
-        dtDatosEmpresa = Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf Lornezo.Business.Negocio.DatosEmpresa.FilterSinLogos, Nothing)
+        dtDatosEmpresa = Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf Business.Negocio.DatosEmpresa.FilterSinLogos, Nothing)
         f = New Cyrinex.Expertis.Engine.Filter
 
         ' Ticked lines with a label count of zero or less produce no labels.
