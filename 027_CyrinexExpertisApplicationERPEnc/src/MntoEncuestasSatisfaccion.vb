@@ -89,7 +89,7 @@ Public Class MntoEncuestasSatisfaccion
         Me.NavigationFields = "IDEmpresa"
         Me.ViewName = "tbMaestroEmpresa"
         Me.TryDataBinding(Me.AdvIDEmpresa, New System.Windows.Forms.Binding("Text", Me, "IDEmpresa", True))
-        mOrigenEncuesta = infoEncuesta.enumOrigenEncuesta.Empresa
+        mOrigenEncuesta = infoEncuesta.enumOrigenEncuesta.Cuenta
     End Sub
 
     Private Sub LoadEnums()
@@ -133,7 +133,7 @@ Public Class MntoEncuestasSatisfaccion
                     strOrigen = Me.advIDCliente.Text
                 Case infoEncuesta.enumOrigenEncuesta.Proveedor
                     strOrigen = Me.advIDProveedor.Text
-                Case infoEncuesta.enumOrigenEncuesta.Empresa
+                Case infoEncuesta.enumOrigenEncuesta.Cuenta
                     strOrigen = Me.AdvIDEmpresa.Text
             End Select
 

@@ -41,15 +41,15 @@ Public Class frmGeneraEncuesta
             Select Case Value
                 Case enumOrigenEncuesta.Cliente
                     mMensajeConfirmacion += " y el Cliente seleccionado. ¿Desea continuar?"
-                    mTipoEncuesta = enumRHTipoEncuesta.Cliente
+                    mTipoEncuesta = enumRHTipoEncuesta.SatisfaccionCliente
 
                 Case enumOrigenEncuesta.Proveedor
                     mMensajeConfirmacion += " y el Proveedor seleccionado. ¿Desea continuar?"
-                    mTipoEncuesta = enumRHTipoEncuesta.Proveedor
+                    mTipoEncuesta = enumRHTipoEncuesta.SatisfaccionProveedor
 
                 Case enumOrigenEncuesta.Cuenta
                     mMensajeConfirmacion += " y la Cuenta seleccionada. ¿Desea continuar?"
-                    mTipoEncuesta = enumRHTipoEncuesta.Cuenta
+                    mTipoEncuesta = enumRHTipoEncuesta.SatisfaccionCuenta
             End Select
         End Set
 

@@ -11,6 +11,8 @@ Public Class CIEtiquetasMailing
 
     Private Sub CIEtiquetasMailing_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
 
+        ' CIMnto runs its first query while loading, before the Load handler below.
+        iniciarDTresultado()
         ' Clear drops the rows but keeps the columns, including the check column added at 599.
         dtRes.Clear()
 
@@ -182,6 +184,7 @@ Public Class CIEtiquetasMailing
     End Function
 
     Private Sub iniciarDTresultado()
+        If dtRes.Columns.Count > 0 Then Exit Sub
         dtRes.Columns.Add("ID", GetType(String))
         dtRes.Columns.Add("Codigo", GetType(String))
         dtRes.Columns.Add("Descripcion", GetType(String))
