@@ -281,3 +281,6 @@ CREATE TABLE IF NOT EXISTS "tbPlanifNecesidadesCompraAgrup" (
     "Comprar" double precision DEFAULT 0,
     PRIMARY KEY ("IDUsuario", "IDGrupo")
 );
+
+-- The safety stock of an item in a warehouse, which the planning nets against.
+ALTER TABLE "tbArticuloAlmacen" ADD COLUMN IF NOT EXISTS "StockSeguridad" double precision DEFAULT 0;
