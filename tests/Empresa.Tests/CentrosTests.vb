@@ -49,6 +49,7 @@
             dt.Rows(0)("DescCentro") = "Centro de corte"
             dt.Rows(0)("Rendimiento") = 0
             centro.Update(dt)
+            form.CancelEdit()
             ShellSession.CloseForms()
         End Try
     End Sub
@@ -68,7 +69,7 @@
             proveedores.Rows(0)("Principal") = False
             form.CurrentRow("DescCentro") = "Taller externo 2"
             Using DatosEmpresaTests.Responder(DialogResult.OK)
-                form.UpdateData()
+                form.Ok.PerformClick()
             End Using
 
             Dim saved As DataRow = New Cyrinex.Expertis.Business.Negocio.Centro().SelOnPrimaryKey("C158S").Rows(0)
@@ -96,6 +97,7 @@
             Dim dt As DataTable = centro.SelOnPrimaryKey("C158B")
             dt.Rows(0)("IDUdMedida") = DBNull.Value
             centro.Update(dt)
+            form.CancelEdit()
             ShellSession.CloseForms()
         End Try
     End Sub
@@ -106,12 +108,12 @@
         Try
             form.NavigateToPrimaryKey(New Object() {"C158A"})
             Application.DoEvents()
-            DatosEmpresaTests.MostrarMarzo(form, "Calendar_CalendarNavigated")
+            DatosEmpresaTests.MostrarMarzo(form)
             Dim cal As Cyrinex.Expertis.Application.ERP.XCalendar.Calendar = Campo(Of Cyrinex.Expertis.Application.ERP.XCalendar.Calendar)(form, "Calendar")
             Assert.AreEqual(3, cal.dsCalendar.Rows.Count)
 
             DatosEmpresaTests.MarcarFestivos(form, 16, 17)
-            form.UpdateData()
+            form.Ok.PerformClick()
 
             Dim f As Filter = DatosEmpresaTests.EntreFechas(New Date(2026, 3, 16), New Date(2026, 3, 17))
             f.Add(New StringFilterItem("IDCentro", "C158A"))

@@ -31,15 +31,16 @@
     End Function
 
     ''' <summary>
-    ''' Shows March 2026 in a calendar screen and fetches its days as the screen does when the user
-    ''' moves the calendar to another month (its CalendarNavigated handler).
+    ''' Shows March 2026 in a calendar screen as the user does: the month chosen, then the view menu's
+    ''' "one month", which raises CalendarNavigated (the screen fetches the month's days) and then
+    ''' lays out and reads the month shown, so the days marked after are taken as changes.
     ''' </summary>
-    Friend Shared Sub MostrarMarzo(ByVal form As Form, ByVal handler As String)
+    Friend Shared Sub MostrarMarzo(ByVal form As Form)
         Dim cal As Cyrinex.Expertis.Application.ERP.XCalendar.Calendar = Campo(Of Cyrinex.Expertis.Application.ERP.XCalendar.Calendar)(form, "Calendar")
-        cal.MonthCountView = Cyrinex.Expertis.Application.ERP.XCalendar.General.enMenuActionVer.maUnMes
         cal.FirstMonth = 3
         cal.MonthYear = 2026
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {cal, EventArgs.Empty})
+        Dim base As Cyrinex.Expertis.Application.ERP.XCalendar.xCalendarBase = DirectCast(cal.Controls.Find("XCalendarBase", True)(0), Cyrinex.Expertis.Application.ERP.XCalendar.xCalendarBase)
+        base.mnuUnMes_Click(base, Nothing)
         Application.DoEvents()
     End Sub
 
@@ -121,7 +122,7 @@
         Dim form As Form = ShellSession.OpenProgram("CALEMPRESA")
         Dim calendario As New Cyrinex.Expertis.Business.General.CalendarioEmpresa
         Try
-            MostrarMarzo(form, "Calendary_CalendaryNavigated")
+            MostrarMarzo(form)
             Dim cal As Cyrinex.Expertis.Application.ERP.XCalendar.Calendar = Campo(Of Cyrinex.Expertis.Application.ERP.XCalendar.Calendar)(form, "Calendar")
             Assert.AreEqual(2, cal.dsAttributes.Select("IDTipoTurno IN ('M', 'N')").Length)
             Assert.AreEqual(5, cal.dsCalendar.Rows.Count)

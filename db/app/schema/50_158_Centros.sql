@@ -20,6 +20,8 @@ ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "FactorAfectaTP" boolean 
 ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "Programable" boolean DEFAULT false;
 ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "ProgOrden" integer;
 ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "ProgVisible" boolean DEFAULT false;
+-- 078 declares ProgVisible first, without the default: the screens' unchecked box is no change.
+ALTER TABLE "tbMaestroCentro" ALTER COLUMN "ProgVisible" SET DEFAULT false;
 ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "Rendimiento" double precision DEFAULT 0;
 ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "TiempoParada" double precision DEFAULT 0;
 ALTER TABLE "tbMaestroCentro" ADD COLUMN IF NOT EXISTS "IDUdMedida" varchar(10);
