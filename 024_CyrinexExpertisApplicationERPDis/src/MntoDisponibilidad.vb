@@ -161,7 +161,7 @@ Public Class MntoDisponibilidad
             Dim fOrig As Filter
             Dim drNew As DataRow
             mCargandoListaDeAlmacenes = True
-            cboAlmacen.Clear()
+            cboAlmacen.DataSource = Nothing
             ' Without a loaded record the combo stays empty.
             If RecordsState = RecordsState.DataLoaded Then
                 fOrig = New Filter

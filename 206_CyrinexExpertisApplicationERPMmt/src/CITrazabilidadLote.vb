@@ -20,6 +20,7 @@ Public Class CITrazabilidadLote
     ''' Last item value seen by SelectionChanged, used to tell a real change from a repeated event.
     ''' </summary>
     Protected mIdArticulo As String
+    Protected mGestionDobleUnidad As Boolean
 #End Region
 
 #Region " Carga de datos "
