@@ -152,3 +152,42 @@ SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001', t.text
        AS t (nombenum, nombmiembro, texto)
   JOIN xenumerate e ON e.nombenum = t.nombenum AND e.nombmiembro = t.nombmiembro
 ON CONFLICT DO NOTHING;
+
+-- The route screens of 004 (route types with their operations, the subcontracting price update) and
+-- the entities of the route operations' parameters; the operation dialogs (internal, external,
+-- parameters, trades, tools) open from the route grid and have no program of their own.
+SELECT standin.seed_entity('RutaParametro', 'tbRutaParametro', 'Cyrinex.Expertis.Business.Negocio.RutaParametro', 'Expertis.Business.Negocio', 'DescParametro', '{ID}', '{IDRutaOp,IDParametro,DescParametro,Valor}');
+SELECT standin.seed_entity('OperacionDetalle', 'tbOperacionDetalle', 'Cyrinex.Expertis.Business.Negocio.OperacionDetalle', 'Expertis.Business.Negocio', 'DescParametro', '{IDParametro}', '{IDOperacion,DescParametro,Valor}');
+SELECT standin.seed_program('Maestros', 'Artículos', 'MTIPORUTA', 'Tipos de Ruta', 'Expertis.Application.ERP.Articulos',
+                            'Cyrinex.Expertis.Application.ERP.Articulos.MntoTiposRuta');
+SELECT standin.seed_program('Maestros', 'Artículos', 'CIACTPRECIOSUBC', 'Actualizar Precios de Subcontratación', 'Expertis.Application.ERP.Articulos',
+                            'Cyrinex.Expertis.Application.ERP.Articulos.CIActPrecioEstandarSubcProv');
+INSERT INTO xenumerate (nombenum, nombmiembro, valor)
+VALUES ('enumtrTipoOperacion', 'Interna', 0),
+       ('enumtrTipoOperacion', 'Externa', 1),
+       ('enumrControlProduccion', 'rNo', 0),
+       ('enumrControlProduccion', 'rSi', 1),
+       ('enumPrecioSubcProv', 'normal', 0),
+       ('enumPrecioSubcProv', 'actJanto', 1),
+       ('enumPrecioSubcProv', 'contable', 2),
+       ('enumorTiempo', 'ortDias', 0),
+       ('enumorTiempo', 'ortHoras', 1),
+       ('enumorTiempo', 'ortMinutos', 2),
+       ('enumorTiempo', 'ortSegundos', 3)
+ON CONFLICT DO NOTHING;
+INSERT INTO xenumeratetraslation (nombenum, nombmiembro, ididioma, traduccion)
+SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001', t.texto
+  FROM (VALUES ('enumtrTipoOperacion', 'Interna', 'Interna'),
+               ('enumtrTipoOperacion', 'Externa', 'Externa'),
+               ('enumrControlProduccion', 'rNo', 'No'),
+               ('enumrControlProduccion', 'rSi', 'Sí'),
+               ('enumPrecioSubcProv', 'normal', 'Porcentaje'),
+               ('enumPrecioSubcProv', 'actJanto', 'Nuevo Precio por Línea'),
+               ('enumPrecioSubcProv', 'contable', 'Cuenta Contable'),
+               ('enumorTiempo', 'ortDias', 'Días'),
+               ('enumorTiempo', 'ortHoras', 'Horas'),
+               ('enumorTiempo', 'ortMinutos', 'Minutos'),
+               ('enumorTiempo', 'ortSegundos', 'Segundos'))
+       AS t (nombenum, nombmiembro, texto)
+  JOIN xenumerate e ON e.nombenum = t.nombenum AND e.nombmiembro = t.nombmiembro
+ON CONFLICT DO NOTHING;
