@@ -722,7 +722,7 @@ Public Class frmVisual
         Dim oDataEngine As New Expertis.Engine.BE.DataEngine
         ' LoadTreeView only opens a new node when an id changes from the previous row. Rows must
         ' therefore arrive grouped by tipo and then familia, or duplicate group nodes appear.
-        Return oDataEngine.RetrieveData("vfrmVisual", Nothing, Nothing, "IdTipo, IdFamilia, IdSubFamilia DESC, IdActivo", False)
+        Return oDataEngine.RetrieveData("vfrmVisual", Nothing, CType(Nothing, IFilter), "IdTipo, IdFamilia, IdSubFamilia DESC, IdActivo", False)
     End Function
     Public Sub LoadTreeView(ByRef Tree As TreeView, ByVal dtt As DataTable, Optional ByVal strFilter As String = Nothing)
         Dim strPrevious As String

@@ -42,9 +42,11 @@ Public NotInheritable Class ShellSession
         If mShell IsNot Nothing Then
             ' Closing the Shell closes its MDI children and logs the session out (Shell_Closed:
             ' ExpertisApp.CloseSession), so only the CallContext is left to empty.
-            mShell.Close()
-            mShell.Dispose()
-            Application.DoEvents()
+            Using Responder()
+                mShell.Close()
+                mShell.Dispose()
+                Application.DoEvents()
+            End Using
             mShell = Nothing
             System.Runtime.Remoting.Messaging.CallContext.FreeNamedDataSlot(SessionInformation.SessionSlot)
         Else
@@ -65,14 +67,7 @@ Public NotInheritable Class ShellSession
 
     ''' <summary>Closes the Shell's open programs.</summary>
     Public Shared Sub CloseForms()
-        ' A screen left with changes asks whether to keep them: the answer is No, as a test that
-        ' failed half-way leaves its changes behind.
-        Dim responder As New Timer With {.Interval = 200}
-        AddHandler responder.Tick, Sub()
-                                       Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
-                                       If f IsNot Nothing Then f.DialogResult = DialogResult.No
-                                   End Sub
-        responder.Start()
+        Dim answering As Timer = Responder()
         Try
             For Each child As Form In mShell.MdiChildren
                 child.Close()
@@ -80,10 +75,23 @@ Public NotInheritable Class ShellSession
             Next
             Application.DoEvents()
         Finally
-            responder.Stop()
-            responder.Dispose()
+            answering.Dispose()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Answers No to the dialog a closing window shows (a screen left with changes asks whether to
+    ''' keep them; an error left by a test that failed half-way is shown), so that no test waits on it.
+    ''' </summary>
+    Private Shared Function Responder() As Timer
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                   If f IsNot Nothing Then f.DialogResult = DialogResult.No
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
 
     Private Shared Sub SetShared(ByVal type As Type, ByVal name As String, ByVal value As Object)
         type.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, value)
