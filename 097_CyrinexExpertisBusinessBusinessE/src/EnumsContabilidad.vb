@@ -244,6 +244,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Falso = No
         Negativo = No
         Positivo = Si
+        ' ... and the calibration equipment query's (202: active only).
+        Verdadero = Si
     End Enum
 
     ''' <summary>Situation of a collection (tbCobro.Situacion).</summary>

@@ -45,7 +45,7 @@ Public Class MntoEquiposContro
     End Sub
 
     ''' <summary>Le asigna un valor por defecto a la Incertidumbre</summary>
-    Protected Overridable Sub jsGridCalibracionInforme_FormattingColumns()
+    Protected Overridable Sub jsGridCalibracionInforme_FormattingColumns() Handles jsGridCalibracionInforme.FormattingColumns
         With jsGridCalibracionInforme
             .Columns.Item("Incertidumbre").DefaultValue = 0
         End With

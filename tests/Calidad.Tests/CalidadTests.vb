@@ -143,7 +143,7 @@
     End Sub
 
     Private Sub GuardarFichaInforme(ByVal equipo As String, ByVal fecha As Date, ByVal aceptado As Boolean, ByVal numero As String)
-        Dim dt As DataTable = Ficha(New CalibracionInforme(), "IDCalibracionEquipo", equipo, "FechaCalibracion", fecha, "Aceptado", aceptado)
+        Dim dt As DataTable = Ficha(New CalibracionInforme(), "IDCalibracionEquipo", equipo, "Fecha", fecha, "Aceptado", aceptado)
         If numero IsNot Nothing Then
             ' A number typed by hand, as the report's rule leaves it: without counter.
             dt.Rows(0)("NCalibracionInforme") = numero
