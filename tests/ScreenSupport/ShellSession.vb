@@ -42,6 +42,10 @@ Public NotInheritable Class ShellSession
         If mShell IsNot Nothing Then
             ' Closing the Shell closes its MDI children and logs the session out (Shell_Closed:
             ' ExpertisApp.CloseSession), so only the CallContext is left to empty.
+            ' The Shell polls for alerts until the process ends; a session that ends before the
+            ' tests do stops its polling first.
+            Dim watcher As Timer = TryCast(mShell.GetType().GetField("m_AlertWatcher", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(mShell), Timer)
+            If watcher IsNot Nothing Then watcher.Stop()
             Using Responder()
                 mShell.Close()
                 mShell.Dispose()
