@@ -31,7 +31,7 @@ Partial Public Class EmpresaActividad
         info.IDSituacionActividad = datos.IDSituacionActividad
         info.IDOperario = datos.IDOperario
         info.Fecha = datos.Fecha
-        info.Hora = datos.Hora
+        info.Hora = IIf(Length(datos.Hora) > 0, Format(datos.Hora, "HH:mm"), DBNull.Value)
         info.Texto = datos.Texto
         Return info
     End Function

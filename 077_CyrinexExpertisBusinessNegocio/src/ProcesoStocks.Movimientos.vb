@@ -68,6 +68,7 @@ Partial Public Class ProcesoStocks
         BusinessHelper.UpdateTable(dtMov)
 
         r.IDLineaMovimiento = drMov("IDLineaMovimiento")
+        r.CantidadMovimiento = -s.Cantidad
         r.Estado = EstadoStock.Ok
         Return r
     End Function

@@ -28,8 +28,8 @@
     <Test()> Public Sub ElSoporteOnlineConsultaLasPreguntasDelServicio()
         Dim form As CIMnto = DirectCast(ShellSession.OpenProgram("CIONLINEHELP"), CIMnto)
         Try
-            Dim estados As EnumData = DirectCast(DatosEmpresaTests.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxEstado").DataSource, EnumData)
-            CollectionAssert.Contains((From r As DataRowView In estados.EnumView Select CStr(r("Text"))).ToList(), "Registrado")
+            Dim estados As DataView = DirectCast(DatosEmpresaTests.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxEstado").DataSource, DataView)
+            CollectionAssert.Contains((From r As DataRowView In estados Select CStr(r("Text"))).ToList(), "Registrado")
 
             form.Execute()
             Application.DoEvents()

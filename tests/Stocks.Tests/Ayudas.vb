@@ -116,8 +116,8 @@ Friend NotInheritable Class Ayudas
     End Function
 
     ''' <summary>
-    ''' The data of the report last shown in the Shell's report viewer (what the program bound to the
-    ''' report stand-in's document): its first table.
+    ''' The data of the report last shown in the Shell's report viewer (what the engine bound to the
+    ''' report stand-in's document's tables): its first table.
     ''' </summary>
     Public Shared Function Informe() As DataTable
         ' The viewer is a Friend class of the engine: it is found by its type name and read by its fields.
@@ -125,7 +125,7 @@ Friend NotInheritable Class Ayudas
         Assert.IsNotNull(visor, "no report viewer open")
         Dim gestor As Object = Campo(Of Object)(visor, "mReportManager")
         Dim documento As CrystalDecisions.CrystalReports.Engine.ReportDocument = DirectCast(CallByName(gestor, "ReportSource", CallType.Get), CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        Return DirectCast(documento.DataSource, DataSet).Tables(0)
+        Return DirectCast(documento.Database.Tables(0).DataSource, DataSet).Tables(0)
     End Function
 
     ''' <summary>Closes the programs open in the Shell, dropping what a failed step left unsaved.</summary>

@@ -73,17 +73,10 @@ Imports Cyrinex.Expertis.Business.CRM
         Dim e1 As String = NuevaEmpresa(), e2 As String = NuevaEmpresa()
         Dim campaña As String = NuevoCodigo("K")
         Insertar(New Campana(), "IDCampaña", campaña, "DescCampaña", "Campaña " & campaña)
-        Dim datos As New EmpresaActividad.infoDatosActividad
-        datos.IDEmpresa = New String() {e1, String.Empty, e2}
-        datos.IDCampaña = campaña
-        datos.IDTipoActividad = "LLAM"
-        datos.IDSituacionActividad = "PTE"
-        datos.IDOperario = "OP2"
-        datos.Fecha = Today
-        datos.Hora = "10:00:00"
-        datos.Texto = "Presentación"
-        Tarea(GetType(EmpresaActividad), "ADDActividades", datos)
-        Tarea(GetType(EmpresaActividad), "ADDActividades", datos)
+        ' As the advanced companies query generates them (CIEmpresasAvanzadas).
+        Dim datos As New infoDatosActividad(New String() {e1, String.Empty, e2}, campaña, Nothing, "LLAM", "PTE", "OP2", Today, Today.AddHours(10), "Presentación", String.Empty)
+        ExpertisApp.ExecuteTask(Of infoDatosActividad)(AddressOf EmpresaActividad.ADDActividades, datos)
+        ExpertisApp.ExecuteTask(Of infoDatosActividad)(AddressOf EmpresaActividad.ADDActividades, datos)
 
         Dim f As New Filter(FilterUnionOperator.Or)
         f.Add(New StringFilterItem("IDEmpresa", e1))

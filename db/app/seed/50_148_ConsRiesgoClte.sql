@@ -3,8 +3,9 @@
 -- and a due not collected (1200) besides one collected (300): 3500 consumed, 1500 left.
 INSERT INTO tbmaestrocliente (idcliente, desccliente, riesgo, riesgoconcedido) VALUES ('C148CLI', 'Suministros Levante', true, 5000);
 INSERT INTO tbpedidoventacabecera (idpedido, npedido, fechapedido, idcliente) VALUES (1480001, 'PV148-1', DATE '2026-03-02', 'C148CLI');
-INSERT INTO tbpedidoventalinea (idlineapedido, idpedido, qpedida, qservida, importe, importea, estado)
-VALUES (1480001, 1480001, 10, 5, 2000, 2000, 1);
+INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, activo, venta) VALUES ('C148ART', 'Bomba de agua', true, true);
+INSERT INTO tbpedidoventalinea (idlineapedido, idpedido, idarticulo, qpedida, qservida, importe, importea, estado)
+VALUES (1480001, 1480001, 'C148ART', 10, 5, 2000, 2000, 1);
 INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, fechaalbaran, idcliente) VALUES (1480001, 'AV148-1', DATE '2026-03-05', 'C148CLI');
 INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, importe, importea, estadofactura) VALUES (1480001, 1480001, 800, 800, 0);
 INSERT INTO tbfacturaventacabecera (idfactura, nfactura, fechafactura, idcliente, estado)

@@ -1046,7 +1046,9 @@ namespace Janus.Windows.GridEX
                 ApplySort();
             }
             CurrentLayout = layout;
-            OnLayoutLoad(EventArgs.Empty);
+            // a layout loaded while the designer initializes the grid is announced at EndInit,
+            // once every designer property (UseCheck, CheckFields, ...) is set
+            if (initializing) layoutLoadPending = true; else OnLayoutLoad(EventArgs.Empty);
         }
         public void LoadLayout(System.IO.Stream stream)
         {
@@ -1147,12 +1149,13 @@ namespace Janus.Windows.GridEX
 
         // ================= ISupportInitialize =================
 
-        bool initializing;
+        bool initializing, layoutLoadPending;
         public void BeginInit() { initializing = true; }
         public void EndInit()
         {
             initializing = false;
             if (structureDirty) RebuildColumns();
+            if (layoutLoadPending) { layoutLoadPending = false; OnLayoutLoad(EventArgs.Empty); }
         }
 
         // ================= events =================
