@@ -30,6 +30,13 @@ namespace Cyrinex.Expertis.Engine
         Reverse = NoRelation,
         // The promotion's gifts grid, joined through LinkFields to the article line above it and
         // requeried by hand when that line changes (Join).
-        Join = ChildMode
+        Join = ChildMode,
+        // The stock movements' unposting dialog (039 frmDescontabilizar), whose grid gets its table by code.
+        And = NoRelation,
+        // The attendance screen's summary grid (021 CIDedicacion), whose table the query fills by code.
+        MasterView = NoRelation,
+        // The packaging materials' submaterials grid (224), joined through LinkFields to the material
+        // above it and requeried by hand when that row changes (Detail).
+        Detail = ChildMode
     }
 }

@@ -26,4 +26,6 @@ Public Enum CheckFieldType
     TextField = Numeric
     [Date] = [DateTime]
     [Decimal] = Numeric
+    ' ... and the sales invoices' print list (036): the copies to print (Numerica).
+    Numerica = Numeric
 End Enum

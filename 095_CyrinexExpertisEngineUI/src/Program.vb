@@ -1362,6 +1362,11 @@ Partial Public Class ExpertisApp
         End Try
     End Function
 
+    ''' <summary>The icon of an action that names no image file: none, as for an empty file name (224's actions).</summary>
+    Public Shared Function GetIcon() As Icon
+        Return GetIcon(String.Empty)
+    End Function
+
     Public Shared Function GetIcon(ByVal fileName As String, Optional ByVal filePath As String = Nothing) As Icon
         Try
             If Len(fileName) <> 0 Then

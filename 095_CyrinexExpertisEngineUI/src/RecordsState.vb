@@ -52,4 +52,10 @@ Public Enum RecordsState
     Added = [New]
     ' ... and the receipt labels screen (171): its rows shown, with no pending change (Browsing).
     Browsing = Saved
+    ' ... and the sales notes' print list (113): its rows shown with no pending change (Unmodified), and
+    ' kept as changed so the copies typed in its grid stay (ModifiedRecord).
+    Unmodified = Saved
+    ModifiedRecord = Modified
+    ' ... and the electronic invoices' list (036), kept in edit so its rows' files and addresses can be changed (EditMode).
+    EditMode = Modified
 End Enum
