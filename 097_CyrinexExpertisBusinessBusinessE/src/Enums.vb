@@ -492,6 +492,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ReciboDevuelto = 9
         ' The closing of a work order in the permanent inventory.
         tcInvPermanenteStock_CierreOrdFabricacion = 71
+        ' The permanent inventory's posting screens (039): purchase and sales delivery notes, stock
+        ' movements and work in progress.
+        htcAlbaranCompra = tcAlbaranCompra
+        AlbaranVenta = tcAlbaranVenta
+        cnContabilizacionStocks = eTipoContabLineaMovtoStock
+        eMovPersistentes = eTipoContabOFControl
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -821,6 +827,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The warehouse terminal's name for a movement whose kind it leaves to the process (the inventory
         ' posts it as Inventario).
         NoIndefinido = -1
+        ' The permanent inventory's names (039): the delivery notes in and out, the inventory taken at
+        ' a stock close, and the shift change, which moves no stock and is left out of its filter.
+        EntradaCompra = tmEntAlbaranCompra
+        SalidaVenta = tmSalAlbaranVenta
+        InventarioCierre = 14
+        CambioTurno = 15
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1095,6 +1107,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         aclFacturado = 2
         aclParcFacturado = 1
         NoFacturado = aclNoFacturado
+        ' The permanent inventory's purchase posting (039): a line invoiced through several invoices.
+        FacturadoVarios = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1113,6 +1127,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         aclNoActualizado
         aclActualizado
         aclSinGestion
+        ' The permanent inventory's purchase posting (039): the line received into stock, or its stock
+        ' movement cancelled.
+        Recibido = aclActualizado
+        Anulado = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1152,6 +1170,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' A rental delivery line: still to be billed (its returns pending), or billed in full.
         enumavlEstadoSinFacturarConduces = avlNoFacturado
         enumavlEstadoCompletamenteFacturado = avlFacturado
+        ' The permanent inventory's sales posting (039): a line not yet invoiced.
+        Pendiente = avlNoFacturado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1164,6 +1184,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         stkEstadoVendido = 1
         ' Maintenance lines' name for a line without stock management.
         NoGestionadoStock = avlSinGestion
+        ' The permanent inventory's sales posting (039): the line's stock delivered.
+        StockEntregado = avlActualizado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -1,0 +1,162 @@
+' 039 InvPermanente: the permanent inventory's posting screens opened from their menu items (Stocks >
+' Inventario Permanente): purchase and sales delivery note lines, stock movements and work order
+' operations to post; undoing the posting of what was posted (its journal lines removed, the line's
+' state recomputed), refused where the entry lies in a closed month.
+<TestFixture()> Public Class InvPermanenteTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Ayudas.Cerrar()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the form action; the unposting dialog it opens is accepted as a user accepts it (its rows
+    ''' read first) and cancelled if it stays open, any message box is answered OK. The dialog's row
+    ''' count and the texts shown.
+    ''' </summary>
+    Private Shared Function Descontabilizar(ByVal form As FormBase, ByVal accion As String, ByRef filasDialogo As Integer) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim filas As Integer = -1
+        Dim pendiente As Boolean
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not f.Modal OrElse Not f.Visible Then Continue For
+                                       If f.Name.StartsWith("frmDescontabilizar") Then
+                                           ' Accepted once; a dialog still open after that (the unposting was
+                                           ' refused) is cancelled.
+                                           ' The click is posted, so the message boxes it may show are answered
+                                           ' by the next ticks.
+                                           Dim boton As System.Windows.Forms.Button
+                                           If filas < 0 Then
+                                               filas = Ayudas.Control(Of Janus.Windows.GridEX.GridEX)(f, "GrdApuntes").RowCount
+                                               boton = Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmdAceptar")
+                                           Else
+                                               boton = Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmdCancelar")
+                                           End If
+                                           If Not pendiente Then
+                                               pendiente = True
+                                               f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                   boton.PerformClick()
+                                                                                   pendiente = False
+                                                                               End Sub))
+                                           End If
+                                       Else
+                                           Dim campo As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                           textos.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                                           f.DialogResult = DialogResult.OK
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            Dim a As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = accion)
+            a.ActionSub.Invoke()
+            Application.DoEvents()
+        Finally
+            timer.Dispose()
+        End Try
+        filasDialogo = filas
+        Return textos
+    End Function
+
+    Private Shared Function Apuntes(ByVal idDocumento As Integer, ByVal tipoApunte As Integer) As Integer
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("IDDocumento", idDocumento))
+        f.Add(New NumberFilterItem("IDTipoApunte", tipoApunte))
+        Return New DataEngine().Filter("tbDiarioContable", f).Rows.Count
+    End Function
+
+    <Test()> Public Sub CIContaACMuestraLoPendienteYDescontabilizaUnaLinea()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAAC"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "AdvIdProveedor").Text = "A4PROV"
+        ' It opens on the lines not posted: the posted one is not listed.
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.Contains("390011", Ayudas.Columna(form.Grid, "IDLineaAlbaran"))
+        Assert.IsFalse(Ayudas.Columna(form.Grid, "IDLineaAlbaran").Contains("390012"))
+
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Contabilizado))
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(New String() {"390012"}, Ayudas.Columna(form.Grid, "IDLineaAlbaran").ToArray())
+        form.CheckRecord(0)
+        Dim filas As Integer
+        Dim textos As List(Of String) = Descontabilizar(form, "Descontabilizar", filas)
+        Assert.IsEmpty(textos)
+        Assert.AreEqual(2, filas)
+        Assert.AreEqual(0, Apuntes(390012, enumDiarioTipoApunte.AlbaranCompra))
+        Dim linea As DataTable = New AlbaranCompraLinea().SelOnPrimaryKey(390012)
+        Assert.AreEqual(CInt(enumContabilizado.NoContabilizado), CInt(linea.Rows(0)("Contabilizado")))
+        ' The screen was queried again: the line is no longer among the posted ones.
+        Assert.AreEqual(0, form.Grid.RowCount)
+    End Sub
+
+    <Test()> Public Sub CIContaAVDescontabilizaUnaLineaEntregada()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAAV"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "AdvIdCliente").Text = "A4CLI"
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Todos))
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(New String() {"390021", "390022"}, Ayudas.Columna(form.Grid, "IDLineaAlbaran").OrderBy(Function(s) s).ToArray())
+
+        ' Only the posted line is undone: the other one, checked too, is left out.
+        form.CheckRecord(0)
+        form.CheckRecord(1)
+        Dim filas As Integer
+        Assert.IsEmpty(Descontabilizar(form, "Descontabilizar", filas))
+        Assert.AreEqual(2, filas)
+        Assert.AreEqual(0, Apuntes(390022, enumDiarioTipoApunte.Albaran_de_Venta))
+        Dim linea As DataTable = New AlbaranVentaLinea().SelOnPrimaryKey(390022)
+        Assert.AreEqual(CInt(enumContabilizado.NoContabilizado), CInt(linea.Rows(0)("Contabilizado")))
+    End Sub
+
+    <Test()> Public Sub CIContaMovtosDescontabilizaUnMovimiento()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAMOVTOS"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "Articulo").Text = "A4-MESA"
+        Ayudas.Control(Of AdvSearch)(form, "Almacen").Text = "A4ALM"
+        ' Its default puts no condition on the posting state: posted and unposted movements show,
+        ' with the running stock of the article in the warehouse.
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDLineaMovimiento", "390032")
+        Ayudas.Fila(form.Grid, "IDLineaMovimiento", "390031")
+        Assert.AreEqual(2.0, CDbl(form.Grid.GetRow(i).Cells("Acumulado").Value))
+
+        form.CheckRecord(i)
+        Dim filas As Integer
+        Assert.IsEmpty(Descontabilizar(form, "Descontabilizar Movimientos", filas))
+        Assert.AreEqual(2, filas)
+        Assert.AreEqual(0, Apuntes(390032, enumDiarioTipoApunte.AjustesStocksNegativos))
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("IDLineaMovimiento", 390032))
+        Assert.AreEqual(0, CInt(New DataEngine().Filter("tbHistoricoMovimiento", f).Rows(0)("Contabilizado")))
+    End Sub
+
+    <Test()> Public Sub UnMovimientoContabilizadoEnUnMesCerradoNoSeDescontabiliza()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAMOVTOS"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "Articulo").Text = "A4-MESA"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        form.CheckRecord(Ayudas.Fila(form.Grid, "IDLineaMovimiento", "390033"))
+        Dim filas As Integer
+        Dim textos As List(Of String) = Descontabilizar(form, "Descontabilizar Movimientos", filas)
+        Assert.AreEqual(1, textos.Count)
+        StringAssert.Contains("período cerrado", textos(0))
+        Assert.AreEqual(2, Apuntes(390033, enumDiarioTipoApunte.AjustesStocksNegativos))
+    End Sub
+
+    <Test()> Public Sub CIContaOFControlMuestraLasOperacionesDeLaOrden()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAOFCONTROL"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "AdvOrden").Text = "390041"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(New String() {"OP039"}, Ayudas.Columna(form.Grid, "IDOperacion").ToArray())
+        ' Nothing checked: nothing to post.
+        Dim textos As List(Of String) = Ayudas.Accion(form, "Contabilizar", Function(t As String) DialogResult.OK)
+        Assert.AreEqual(New String() {"No hay datos para contabilizar."}, textos.ToArray())
+    End Sub
+
+End Class
