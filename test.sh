@@ -4,9 +4,17 @@ set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
-tests=$(ls bin/*.Tests.dll 2>/dev/null || true)
-if command -v xvfb-run >/dev/null; then
-  xvfb-run -a mono bin/TestRunner.exe $tests
-else
-  mono bin/TestRunner.exe $tests
-fi
+# Each test assembly runs in a process of its own, as each family's screens would in a session of
+# their own: no Shell, timer or shared state of one family's tests reaches another's. The closing
+# line adds up the assemblies' own closing lines.
+run() { if command -v xvfb-run >/dev/null; then xvfb-run -a mono bin/TestRunner.exe "$1"; else mono bin/TestRunner.exe "$1"; fi; }
+passed=0; failed=0
+for t in bin/*.Tests.dll; do
+  out=$(run "$t" | tee /dev/stderr | tail -1 || true)
+  p=$(echo "$out" | sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1/p')
+  f=$(echo "$out" | sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\2/p')
+  if [ -z "$p" ]; then echo "$t: no closing line" >&2; f=1; p=0; fi
+  passed=$((passed + p)); failed=$((failed + f))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ]
