@@ -11,7 +11,7 @@ Public Class CIPartesPresencia
     ''' </summary>
     Private Sub CIPartesPresencia_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
 
-        e.Filter.Add("IDOperario", FilterOperator.Equal, Me.advOperario.Value, FilterType.Numeric)
+        e.Filter.Add("IDOperario", FilterOperator.Equal, Me.advOperario.Value, FilterType.String)
 
         ' With the next line this bounds Fecha inclusively, so records dated on either chosen day
         ' are listed.
@@ -19,9 +19,9 @@ Public Class CIPartesPresencia
 
         e.Filter.Add("Fecha", FilterOperator.LessThanOrEqual, Me.clbFechaHasta.Value, FilterType.Date)
 
-        e.Filter.Add("IDCategoria", FilterOperator.Equal, Me.advCategoria.Value, FilterType.Numeric)
+        e.Filter.Add("IDCategoria", FilterOperator.Equal, Me.advCategoria.Value, FilterType.String)
 
-        e.Filter.Add("IDOficio", FilterOperator.Equal, Me.advOficio.Value, FilterType.Numeric)
+        e.Filter.Add("IDOficio", FilterOperator.Equal, Me.advOficio.Value, FilterType.String)
 
     End Sub
 

@@ -27,7 +27,7 @@ Public Class MntoControlPresenciaSencillo
     ''' are not seen until the form loads again.
     ''' </summary>
     Private Sub LoadOperarios()
-        MDtOperarios = New Operario().Filter(Nothing, Nothing, Nothing)
+        MDtOperarios = New Operario().Filter()
     End Sub
 
     Private Sub MntoControlPresenciaLibreria_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -142,13 +142,13 @@ Public Class MntoControlPresenciaSencillo
                     ' no confirmation on screen.
                     Select Case intTipoAccion
 
-                        Case Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.tipoAltaParteEntrada, _
-                             Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.tipoAltaParteEntradaAlmuerzo, _
-                             Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.tipoAltaParteAutoAltaEntrada
+                        Case Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.TipoEntradaPrimera, _
+                             Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.TipoEntrada, _
+                             Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.TipoEntradaConAusencia
 
                             frmMessages.ShowText(MDescOperario & vbNewLine & "\ENTRADA/")
 
-                        Case Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.tipoAltaParteSalida
+                        Case Cyrinex.Expertis.Business.ControlPresencia.ControlPresencia.enumTipoAltaParte.TipoSalida
 
                             frmMessages.ShowText(MDescOperario & vbNewLine & "\SALIDA/")
 
