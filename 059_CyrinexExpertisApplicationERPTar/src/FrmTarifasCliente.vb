@@ -189,13 +189,13 @@ Public Class FrmTarifasCliente
 
         Select Case Tab1.SelectedTab.Key
             Case "Principal"
-                SetCIPrimaryObject(GridClientes)
+                SetCIPrimaryObject(GridClientes, False)
                 e.Filter.Add("IDCliente", FilterOperator.Equal, advCliente.Value, FilterType.String)
                 e.Filter.Add("IDPais", FilterOperator.Equal, advPais.Value, FilterType.String)
                 e.Filter.Add("IDZona", FilterOperator.Equal, advZona.Value, FilterType.String)
                 e.Filter.Add("IDMercado", FilterOperator.Equal, advMercado.Value, FilterType.String)
             Case "Secundario"
-                SetCIPrimaryObject(GridClienteTarifa)
+                SetCIPrimaryObject(GridClienteTarifa, False)
                 e.Filter.Add("IDCliente", FilterOperator.Equal, advCliente.Value, FilterType.String)
                 e.Filter.Add("IDTarifa", FilterOperator.Equal, advTarifa.Value, FilterType.String)
         End Select

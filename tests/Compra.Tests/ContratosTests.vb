@@ -4,15 +4,23 @@
 <TestFixture()> Public Class ContratosTests
 
     Private ContadorContrato As String
+    Private CentroAntes As DataTable
 
     <OneTimeSetUp()> Public Sub Abrir()
         TestSession.Open()
         MonedaInterna()
         ContadorContrato = Contador(GetType(ContratoCabecera).Name, True)
+        CentroAntes = New Cyrinex.Expertis.Business.General.Parametro().SelOnPrimaryKey("CGESTPRED")
         Parametro("CGESTPRED", "CG1")
     End Sub
 
     <OneTimeTearDown()> Public Sub Cerrar()
+        ' The contracts' counter made default here and the default centre go back to what they were:
+        ' the fixtures that run after use the company's own.
+        Dim ec As New EntidadContador
+        ec.Delete(ec.Filter(New StringFilterItem("IDContador", ContadorContrato)))
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        If CentroAntes.Rows.Count > 0 Then Parametro("CGESTPRED", CentroAntes.Rows(0)("Valor").ToString()) Else p.Delete(p.SelOnPrimaryKey("CGESTPRED"))
         TestSession.Close()
     End Sub
 

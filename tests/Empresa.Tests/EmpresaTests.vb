@@ -5,6 +5,7 @@
     End Sub
     <OneTimeTearDown()> Public Sub Cerrar()
         ShellSession.Close()
+        DialogosEmpresa.Detener()
     End Sub
     <Test()> Public Sub AbrirTodos()
         Dim errores As New List(Of String)

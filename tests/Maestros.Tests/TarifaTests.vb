@@ -232,8 +232,9 @@
             form.NavigateToPrimaryKey(New Object() {"TGEN"})
             Application.DoEvents()
             form.CurrentRow("MaxPrioridad") = True
-            form.CurrentRow("FechaDesde") = New Date(2025, 2, 1)
-            form.CurrentRow("FechaHasta") = New Date(2025, 3, 1)
+            ' The dates are typed in their boxes (the boxes write them to the record).
+            Pantallas.Control(Of CalendarBox)(form, "fwiFechaDesde").Value = New Date(2025, 2, 1)
+            Pantallas.Control(Of CalendarBox)(form, "fwiFechaHasta").Value = New Date(2025, 3, 1)
             form.RecordsState = RecordsState.DataEditing
 
             Dim mensajes As List(Of String) = Pantallas.Responder(Sub() form.Ok.PerformClick(), DialogResult.No)
@@ -270,20 +271,19 @@
     End Sub
 
     <Test()> Public Sub FrmTarifasClienteMuestraLosClientesYSusTarifas()
-        Try
-            Dim f As New Cyrinex.Expertis.Application.ERP.Tarifa.FrmTarifasCliente()
-            f.MdiParent = ShellSession.Shell
-            f.Show()
-        Catch ex As Exception
-            Console.WriteLine("DEBUG " & ex.ToString())
-        End Try
         Dim form As CIMntoBase = DirectCast(ShellSession.OpenProgram("MTARCLIENTE"), CIMntoBase)
         Try
+            form.Execute()
+            Application.DoEvents()
             CollectionAssert.IsSupersetOf(Pantallas.Campo(Pantallas.Control(Of Grid)(form, "GridClientes"), "IDCliente"), New String() {"TC01", "TC02"})
             Dim tab As Janus.Windows.UI.Tab.UITab = Pantallas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "Tab1")
             tab.SelectedTab = tab.TabPages("Secundario")
             Application.DoEvents()
-            CollectionAssert.Contains(Pantallas.Campo(Pantallas.Control(Of Grid)(form, "GridClienteTarifa"), "ID"), "TC01|TGEN")
+            form.Execute()
+            Application.DoEvents()
+            ' The grid shows the customer and the tariff (ID, its key, is no column of it).
+            Dim tarifas As Grid = Pantallas.Control(Of Grid)(form, "GridClienteTarifa")
+            CollectionAssert.Contains(Pantallas.Campo(tarifas, "IDCliente").Zip(Pantallas.Campo(tarifas, "IDTarifa"), Function(c, t) c & "|" & t), "TC01|TGEN")
         Finally
             Pantallas.Cerrar()
         End Try

@@ -295,7 +295,13 @@ namespace Janus.Windows.UI.CommandBars
         public UICommand this[int index] { get { return (UICommand)List[index]; } }
         public UICommand this[string key]
         {
-            get { foreach (UICommand c in List) if (string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)) return c; return null; }
+            get
+            {
+                foreach (UICommand c in List) if (string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)) return c;
+                // A bar's link to a manager command holds the sub-commands of its definition.
+                var link = owner as UICommand; var d = link?.Definition;
+                return d != null && d != link ? d.Commands[key] : null;
+            }
         }
         public UICommand Add(UICommand c) { List.Add(c); return c; }
         public UICommand Add(string key) { return Add(new UICommand(key)); }
