@@ -10,7 +10,9 @@ dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
 run() { if command -v xvfb-run >/dev/null; then xvfb-run -a mono bin/TestRunner.exe "$1"; else mono bin/TestRunner.exe "$1"; fi; }
 passed=0; failed=0
 for t in bin/*.Tests.dll; do
-  out=$(run "$t" | tee /dev/stderr | tail -1 || true)
+  log=$(mktemp)
+  run "$t" > "$log" 2>&1 || true
+  cat "$log"; out=$(grep -E '^[0-9]+ passed, [0-9]+ failed' "$log" | tail -1 || true); rm -f "$log"
   p=$(echo "$out" | sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1/p')
   f=$(echo "$out" | sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\2/p')
   if [ -z "$p" ]; then echo "$t: no closing line" >&2; f=1; p=0; fi

@@ -24,9 +24,10 @@ namespace Cyrinex.Expertis.Engine
         // asking a control which data it needs)...
         AddNew = NewRecord, Navigate = GoRecord, Both = All, Qualified = All, AllActions = All, RetrieveData = All,
         Requery = Refresh, UpdateData = Update,
-        // ... no action at all, and the first load of a form's data.
+        // ... no action at all, and the first load of a form's data (no record yet: the view's
+        // structure, with the data its controls list whatever the record).
         None = -1,
-        Initialize = 10, Load = Initialize,
+        Initialize = SchemaOnly, Load = Initialize,
         // A given record loaded again (Reload), the data under the current filter (FilterActual),
         // and an action not known (Unknown).
         Reload = GoRecord, FilterActual = All, Unknown = None,

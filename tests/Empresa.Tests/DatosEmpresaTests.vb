@@ -119,16 +119,18 @@
     End Sub
 
     <Test()> Public Sub CalendarioEmpresaMuestraSusDiasYGuardaLosCambiados()
-        Dim form As Form = ShellSession.OpenProgram("CALEMPRESA")
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("CALEMPRESA"), SimpleMnto)
         Dim calendario As New Cyrinex.Expertis.Business.General.CalendarioEmpresa
         Try
+            form.NavigateToPrimaryKey(New Object() {1})
+            Application.DoEvents()
             MostrarMarzo(form)
             Dim cal As Cyrinex.Expertis.Application.ERP.XCalendar.Calendar = Campo(Of Cyrinex.Expertis.Application.ERP.XCalendar.Calendar)(form, "Calendar")
             Assert.AreEqual(2, cal.dsAttributes.Select("IDTipoTurno IN ('M', 'N')").Length)
             Assert.AreEqual(5, cal.dsCalendar.Rows.Count)
 
             MarcarFestivos(form, 10, 11)
-            DirectCast(form, FormBase).UpdateData()
+            form.Ok.PerformClick()
 
             Dim dias As DataTable = calendario.Filter(EntreFechas(New Date(2026, 3, 10), New Date(2026, 3, 11)))
             Assert.AreEqual(2, dias.Rows.Count)

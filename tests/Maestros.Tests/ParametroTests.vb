@@ -91,6 +91,8 @@
     <Test()> Public Sub MntoGrupoParametroMuestraUnGrupoConSusSubgruposYGuardaUnoNuevo()
         Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MGRUPOPARAMETRO"), SimpleMnto)
         Try
+            form.GoFirst.PerformClick()
+            Application.DoEvents()
             Assert.AreEqual("General", form.CurrentRow("DescGrupoParametro"))
             Dim subgrupos As Grid = Dialogos.Control(Of Grid)(form, "GridSubgrupos")
             CollectionAssert.AreEqual({"MON"}, Ids(subgrupos, "IDSubgrupoParametro"))
