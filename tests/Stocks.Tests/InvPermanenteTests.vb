@@ -151,7 +151,7 @@
 
     <Test()> Public Sub CIContaOFControlMuestraLasOperacionesDeLaOrden()
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAOFCONTROL"), CIMnto)
-        Ayudas.Control(Of AdvSearch)(form, "AdvOrden").Text = "390041"
+        Ayudas.Valor(form, "AdvOrden", 390041)
         Ayudas.SinMensajes(Sub() form.Execute())
         Assert.AreEqual(New String() {"OP039"}, Ayudas.Columna(form.Grid, "IDOperacion").ToArray())
         ' Nothing checked: nothing to post.
