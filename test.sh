@@ -12,10 +12,10 @@ passed=0; failed=0
 for t in bin/*.Tests.dll; do
   log=$(mktemp)
   run "$t" > "$log" 2>&1 || true
-  cat "$log"; out=$(grep -E '^[0-9]+ passed, [0-9]+ failed' "$log" | tail -1 || true); rm -f "$log"
-  p=$(echo "$out" | sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1/p')
-  f=$(echo "$out" | sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\2/p')
-  if [ -z "$p" ]; then echo "$t: no closing line" >&2; f=1; p=0; fi
+  cat "$log"
+  read -r p f < <(sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1 \2/p' "$log" | tail -1) || true
+  rm -f "$log"
+  if [ -z "${p:-}" ]; then echo "$t: no closing line" >&2; f=1; p=0; fi
   passed=$((passed + p)); failed=$((failed + f))
 done
 echo "$passed passed, $failed failed"

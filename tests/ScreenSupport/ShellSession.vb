@@ -71,16 +71,13 @@ Public NotInheritable Class ShellSession
 
     ''' <summary>Closes the Shell's open programs.</summary>
     Public Shared Sub CloseForms()
-        Dim answering As Timer = Responder()
-        Try
+        Using Responder()
             For Each child As Form In mShell.MdiChildren
                 child.Close()
                 child.Dispose()
             Next
             Application.DoEvents()
-        Finally
-            answering.Dispose()
-        End Try
+        End Using
     End Sub
 
     ''' <summary>
