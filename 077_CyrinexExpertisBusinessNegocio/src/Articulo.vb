@@ -77,6 +77,11 @@ Public Class Articulo
     ''' only B-to-A is kept); 1 for the same unit, 0 when the pair is not defined.
     ''' </summary>
     <Task()> Public Shared Function FactorDobleUnidad(ByVal data As DataFactorDobleUnidad, ByVal services As ServiceProvider) As Double
+        ' No second unit given: the article's second internal unit (the receipt's double unit).
+        If Length(data.IDUdMedidaB) = 0 Then
+            Dim dtA As DataTable = New Articulo().SelOnPrimaryKey(data.IDArticulo)
+            If dtA.Rows.Count > 0 Then data.IDUdMedidaB = dtA.Rows(0)("IDUDInterna2") & String.Empty
+        End If
         If Length(data.IDUdMedidaA) > 0 AndAlso data.IDUdMedidaA = data.IDUdMedidaB Then Return 1
         Dim f As New Filter
         f.Add(New StringFilterItem("IDArticulo", data.IDArticulo))

@@ -87,6 +87,15 @@ Public Enum EstadoStock
     ''' <summary>The production reports' names: a movement made (which keeps its link), and an article that keeps no stock.</summary>
     Lote = Actualizado
     Materia = NoGestionadoStock
+    ''' <summary>The till's transfers: a movement still to make, one refused for a negative location; the receipts' name for one made.</summary>
+    PdteActualizarStock = NoActualizado
+    ''' <summary>The purchase note stock update's (111) name for a line still to update.</summary>
+    SinActualizar = NoActualizado
+    UbicacionNegativa = 4
+    Correcto = Actualizado
+    ''' <summary>The maintenance material lines' names (041): stock moved out (sold) and returned, as enumavlEstadoStock.</summary>
+    Vendido = Cyrinex.Expertis.Business.BusinessEnum.enumavlEstadoStock.Vendido
+    Devuelto = Cyrinex.Expertis.Business.BusinessEnum.enumavlEstadoStock.Devuelto
 End Enum
 
 ''' <summary>A stock movement asked of a warehouse by a document line, and how it ended.</summary>

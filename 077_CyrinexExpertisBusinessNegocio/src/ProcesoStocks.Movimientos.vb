@@ -117,6 +117,10 @@ Partial Public Class ProcesoStocks
                 MoverStockAlmacen(r.IDArticulo, r.IDAlmacen, nueva - anterior)
                 drMov("Cantidad") = nueva
                 r.Cantidad = data.Cantidad
+            Case BusinessEnum.enumTipoActualizacion.ValidarMovimiento
+                drMov("FechaDocumento") = data.FechaDocumento
+                drMov("Documento") = data.Documento
+                r.Cantidad = Math.Abs(anterior)
             Case Else
                 MoverStockAlmacen(r.IDArticulo, r.IDAlmacen, -anterior)
                 drMov.Delete()

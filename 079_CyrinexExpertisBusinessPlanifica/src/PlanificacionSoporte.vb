@@ -54,6 +54,10 @@ Public Enum EnumGridAgrup
     GridVisible
     GridAgrupada
     GridAgrupadaInt
+    ' The purchase planning screen's (048) grids: the needs one by one, grouped by article and grouped by article and period.
+    SinAgrupar = GridAgrup
+    ArticuloFecha = 6
+    ArticuloSemana = 7
 End Enum
 
 ''' <summary>

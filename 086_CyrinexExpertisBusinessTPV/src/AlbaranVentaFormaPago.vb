@@ -78,7 +78,7 @@ Public Class AlbaranVentaFormaPago
         Dim oAlbaran As New AlbaranVentaCabecera
         Dim drAlbaran As DataRow = oAlbaran.GetItemRow(data("IDAlbaran"))
 
-        Dim param As General.ParametroVenta = services.GetService(Of General.ParametroVenta)()
+        Dim param As Business.General.ParametroGeneral = services.GetService(Of Business.General.ParametroGeneral)()
         ' The header is only switched when it still carries the provisional TPV counter. An
         ' empty counter or number from AsignarContadorTPV leaves the current value in place.
         If Length(param.ContadorProvisionalTPV) > 0 _
@@ -107,7 +107,7 @@ Public Class AlbaranVentaFormaPago
             Dim oLinea As New AlbaranVentaLinea
 
             Dim oAlbVentaFormaPago As New AlbaranVentaFormaPago
-            Dim p As New General.Parametro
+            Dim p As New Business.General.Parametro
             Dim IDContador As String = p.ContadorProvisionalTPV
 
             For n As Integer = 0 To data.Albaranes.Length - 1
@@ -156,7 +156,7 @@ Public Class AlbaranVentaFormaPago
                 strUpdate = "UPDATE tbAlbaranVentaCabecera "
                 ' Single quotes are doubled so each value stays inside its SQL string literal.
                 ' A counter value is requested once for every row that gets updated.
-                strUpdate &= "SET IDContador = '" & Replace(data.IDContador & "", "'", "''") & "', NAlbaran = '" & Replace(BusinessProcesses.ProcessServer.ExecuteTask(Of String, String)(AddressOf General.Contador.CounterValueID, data.IDContador, services) & "", "'", "''") & "', "
+                strUpdate &= "SET IDContador = '" & Replace(data.IDContador & "", "'", "''") & "', NAlbaran = '" & Replace(BusinessProcesses.ProcessServer.ExecuteTask(Of String, String)(AddressOf Business.General.Contador.CounterValueID, data.IDContador, services) & "", "'", "''") & "', "
                 strUpdate &= "IDTipoAlbaran = '" & Replace(data.IDTipoAlbaran & "", "'", "''") & "' "
                 strUpdate &= "WHERE IDAlbaran = " & data.ID(i)
                 AdminData.Execute(strUpdate)
@@ -230,6 +230,7 @@ Public Class AlbaranVentaFormaPago
                         oAlbVentaFormaPago.Delete(dt)
                         dtAlbaran.Rows(0)("Aparcado") = True
                         UpdateTable(dtAlbaran)
+                        blnRtn = True
                     End If
                 End If
             End If
@@ -260,10 +261,10 @@ Public Class AlbaranVentaFormaPago
                     ' Invoice IDs are saved as server check rows under one process Guid, and
                     ' that Guid is what the un-posting receives to find its set; the marks are
                     ' removed afterwards.
-                    Dim oGuid As Guid = oFV.MarcarRegistro(lstIDFactura.ToArray(), FilterType.Equal)
+                    Dim oGuid As Guid = oFV.MarcarRegistro(lstIDFactura.ToArray(), FilterType.Numeric)
                     Dim oData As New Cyrinex.Expertis.Business.Financiero.DataDescontabilizacion(oGuid, -1)
                     BusinessProcesses.ProcessServer.ExecuteTask(Of Cyrinex.Expertis.Business.Financiero.DataDescontabilizacion)(AddressOf Cyrinex.Expertis.Business.Financiero.ContabilizacionFacturaVenta.Descontabilizar, oData, services)
-                    oFV.DesmarcarRegistro(oGuid, FilterType.Equal)
+                    oFV.DesmarcarRegistro(oGuid, FilterType.Numeric)
                 End If
             Catch ex As Exception
                 ' On any failure the method returns False, so DeshacerPago removes no
@@ -276,7 +277,7 @@ Public Class AlbaranVentaFormaPago
                 ' Every invoice in the view is deleted, whether posted or not.
                 Dim IDFacturas As List(Of Object) = dt.AsEnumerable.Select(Function(dr) dr("IDFactura")).Distinct.ToList
 
-                Dim dt2 As DataTable = oFact.Filter(New InListFilterItem("IDFactura", IDFacturas.ToArray(), FilterType.Equal))
+                Dim dt2 As DataTable = oFact.Filter(New InListFilterItem("IDFactura", IDFacturas.ToArray(), FilterType.Numeric))
                 If dt2.Rows.Count > 0 Then
                     oFact.Delete(dt2)
                 End If

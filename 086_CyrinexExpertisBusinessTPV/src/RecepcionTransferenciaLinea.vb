@@ -191,7 +191,7 @@ Public Class RecepcionTransferenciaLinea
         ElseIf data.RowState = DataRowState.Added Then
             ' New lines post stock only when the ActAutomaticaRecepcionTransferencia parameter is
             ' on. Otherwise the line is saved without moves.
-            Dim recAutomatica As Boolean = New General.Parametro().ActAutomaticaRecepcionTransferencia
+            Dim recAutomatica As Boolean = New Business.General.Parametro().ActAutomaticaRecepcionTransferencia
 
             ' Si la recepcion se configura en el abono de stocks gestion automatica que actualice el stock automaticamente
             If recAutomatica Then

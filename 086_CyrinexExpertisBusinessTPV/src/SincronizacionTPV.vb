@@ -282,7 +282,7 @@ Public Class SincronizacionTPV
                 obj = New Negocio.UsuarioCentroGestion
                 f.Add(New StringFilterItem("IDCentroGestion", FilterOperator.Equal, data.info.DataMaq.IDCentroGestion))
             Case SincronizarEntidad.Operario
-                obj = New General.Operario
+                obj = New Business.General.Operario
             Case SincronizarEntidad.TipoIVA
                 obj = New Negocio.TipoIva
         End Select

@@ -126,6 +126,14 @@ namespace Cyrinex.Expertis.Engine
 		}
 
 		/// <summary>
+		/// The condition of a numeric column in the syntax of a DataView's RowFilter.
+		/// </summary>
+		public static string ComposeNumericFilter(string fieldName, FilterOperator @operator, double value)
+		{
+			return new AdoFilterComposer().ComposeFilterItem(new NumberFilterItem(fieldName, @operator, value));
+		}
+
+		/// <summary>
 		/// A plain column name goes between brackets; one that already has them, or is an
 		/// expression, is left as it is.
 		/// </summary>

@@ -548,5 +548,12 @@ namespace Cyrinex.Expertis.Engine {
 			mAlias = @alias;
 			mReportProviderType = reportProviderType;
 		}
+
+		/// <summary>
+		/// A composer for the report of the alias in the report's own formula syntax (041's work order
+		/// prints), as for SQL Server.
+		/// </summary>
+		public CrystalFilterComposer(string @alias) : this(@alias, ReportProviderType.Crystal) {
+		}
 	}
 }

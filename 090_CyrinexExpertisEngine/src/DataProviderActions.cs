@@ -41,7 +41,13 @@ namespace Cyrinex.Expertis.Engine
         // The availability screens' rows of a query they ran themselves.
         Query = All,
         // ... and the purchase request screen's reload of a request under a filter it gives.
-        Filter = All
+        Filter = All,
+        // ... and the VAT close's load of the lists it offers (its form reads no record of its own).
+        SelectWrite = All,
+        // ... and the purchase offer screen's move to the offer it has just copied.
+        GoTo = GoRecord,
+        // The maintenance screens' names (041): read the current record again (Sync, Stay), find (DoFind).
+        Sync = Refresh, Stay = Refresh, DoFind = Find
 			}
 			#endregion
 }

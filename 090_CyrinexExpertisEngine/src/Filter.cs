@@ -213,6 +213,12 @@ namespace Cyrinex.Expertis.Engine
 				this.Add(fieldName, @operator, value);
 				return;
 			}
+			if (@operator == FilterOperator.Like)
+			{
+				// A LIKE on the text given.
+				Add(new LikeFilterItem(fieldName, Convert.ToString(value)));
+				return;
+			}
 			//Creemos un filtro y añadámoslo.
 			FilterItem item = new FilterItem();
 			// DataType must be set before Value, because the Value setter converts the value using
@@ -1154,6 +1160,13 @@ namespace Cyrinex.Expertis.Engine
 		/// <param name="filterValue">valor a asignar al campo</param>
 		/// <remarks></remarks>
 		public BooleanFilterItem(string field, bool filterValue) : this(field, FilterOperator.Equal, filterValue)
+		{
+		}
+
+		/// <summary>
+		/// A flag that is set (field = True), as the article searches filter active purchase items.
+		/// </summary>
+		public BooleanFilterItem(string field) : this(field, FilterOperator.Equal, true)
 		{
 		}
 

@@ -40,7 +40,9 @@ namespace Cyrinex.Expertis.Engine
         LessThanEqual = LessThanOrEqual, LesserThanOrEqual = LessThanOrEqual, MinorOrEqual = LessThanOrEqual,
         SmallerOrEqual = LessThanOrEqual, SmallerOrEqualThat = LessThanOrEqual, SmallerThanOrEqual = LessThanOrEqual,
         // The rental deposits' names for a value above zero and for one at or below zero.
-        Positive = GreaterThan, NegativeIncludeZero = LessThanOrEqual
+        Positive = GreaterThan, NegativeIncludeZero = LessThanOrEqual,
+        // A LIKE on a text (041's preventive queries); Filter.Add makes it a LikeFilterItem.
+        Like = 20
     }
     #endregion
 }

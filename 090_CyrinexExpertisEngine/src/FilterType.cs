@@ -25,6 +25,8 @@ namespace Cyrinex.Expertis.Engine
         Number = Numeric, Integer = Numeric, Bool = Boolean, DateOnly = DateTime,
         // ... and the purchase processes CaseSensitive for a list compared as exact text.
         CaseSensitive = String,
+        // ... and the fixed assets' mass change query AdvanceFilter for an advanced search's code.
+        AdvanceFilter = String,
         // ... and the accounting processes NumberList for a list of numbers, and Automatic for a
         // value whose type the filter takes from the value itself (as Add(field, operator, value)).
         NumberList = Numeric,
@@ -38,7 +40,11 @@ namespace Cyrinex.Expertis.Engine
         // ... and the online questions' consultation DateInterval for a bound of a date range.
         DateInterval = DateTime,
         // ... and the stock price update's BooleanExact for a yes/no column compared as it is.
-        BooleanExact = Boolean
+        BooleanExact = Boolean,
+        // The maintenance queries' names (041): a value typed by its own type (Formatted), a text (NotFormatted, Manual).
+        Formatted = Automatic, NotFormatted = String, Manual = String,
+        // ... and the VAT books' General for a value typed by its own type (a date bound).
+        General = Automatic
     }
     #endregion
 }

@@ -13,7 +13,9 @@ namespace Cyrinex.Expertis.Engine
         /// And = 0 is the default value.
         /// </summary>
         And = 0,
-        Or = 1
+        Or = 1,
+        // The maintenance work reports' name for Or (041).
+        Or_ = Or
     }
     #endregion
 }

@@ -37,6 +37,10 @@ namespace Cyrinex.Expertis.Engine
         MasterView = NoRelation,
         // The packaging materials' submaterials grid (224), joined through LinkFields to the material
         // above it and requeried by hand when that row changes (Detail).
-        Detail = ChildMode
+        Detail = ChildMode,
+        // The budget simulation's contact person combo (192), whose list is loaded by code (Between).
+        Between = NoRelation,
+        // The treasury detail dialog's grid (060 frmDetalle), read through the filter it is given.
+        ForceAbsolutly = NoRelation
     }
 }

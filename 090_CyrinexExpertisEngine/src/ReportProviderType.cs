@@ -18,7 +18,12 @@ namespace Cyrinex.Expertis.Engine
             /// </summary>
             UnKnown = 0,
             SqlServer = 1,
-            Oracle =2
+            Oracle =2,
+            /// <summary>
+            /// The report's own formula syntax (the purchase offers query's prints): booleans as
+            /// True/False, as for SQL Server.
+            /// </summary>
+            Crystal = SqlServer
 		}
 		#endregion
 

@@ -16,6 +16,8 @@ namespace Cyrinex.Expertis.Engine
         // ... and the customer's buyers dialog (every record of its grid).
         Data = AllRecords,
         // ... and the purchase request line's specifications dialog (the active record only).
-        NoRequery = ActiveRecord
+        NoRequery = ActiveRecord,
+        // ... and the treasury detail dialog (060 frmDetalle): every row of its grid after a save.
+        RequeryDetailsOnly = AllRecords
     }
 }

@@ -28,4 +28,6 @@ Public Enum CheckFieldType
     [Decimal] = Numeric
     ' ... and the sales invoices' print list (036): the copies to print (Numerica).
     Numerica = Numeric
+    ' ... and the fixed assets' capital gains query (037): the amounts typed in (Float).
+    Float = Numeric
 End Enum

@@ -1528,6 +1528,11 @@ Partial Public Class ExpertisApp
 		Return GenerateMessage(message, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Function
 
+    ''' <summary>A question or notice with the buttons given and no icon.</summary>
+    Public Shared Function GenerateMessage(ByVal message As String, ByVal buttons As MessageBoxButtons) As DialogResult
+        Return GenerateMessage(message, buttons, MessageBoxIcon.None)
+    End Function
+
     Public Shared Function GenerateMessage(ByVal message As String, ByVal title As String, ByVal buttons As MessageBoxButtons, ByVal icon As MessageBoxIcon, ByVal ParamArray parameters() As Object) As DialogResult
             Dim service As New ApplicationService()
             message = service.GetMessageText(message)

@@ -28,6 +28,8 @@ Public Enum RecordsState
     ' ... and the tariff screen (059): a record shown (DataBrowsing), being edited (DataEditing)
     ' and a new record (DataAdding).
     DataBrowsing = Saved
+    ' ... and the depreciation types screen (037): a record shown with no pending changes (Unchanged).
+    Unchanged = Saved
     DataEditing = Modified
     DataAdding = [New]
     ' ... and the company screens: the query mode a consultation opens in (Consulta), a record
@@ -58,4 +60,18 @@ Public Enum RecordsState
     ModifiedRecord = Modified
     ' ... and the electronic invoices' list (036), kept in edit so its rows' files and addresses can be changed (EditMode).
     EditMode = Modified
+    ' ... and the maintenance screens (041): no record (NoData), a record shown to be edited (Edition,
+    ' EditingRecord), the query mode where navigating only narrows the records (LimitToNavigate).
+    NoData = Initialize
+    Edition = Saved
+    EditingRecord = Saved
+    LimitToNavigate = Search
+    ' ... and the bank extracts and the treasury breakdown (149, 190): rows their query filled by
+    ' code, with no pending change (CommitedChanges, DataLoading).
+    CommitedChanges = Saved
+    DataLoading = Saved
+    ' ... and the purchase programmes (194): a saved record shown (ExistingRecord).
+    ExistingRecord = Saved
+    ' ... and the purchase planning (048): its grid's rows read with no pending change (ReadWrite).
+    ReadWrite = Saved
 End Enum

@@ -66,6 +66,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         STLSolicitada
         STLRecibida = 2
         STLCerrada
+        ' The POS transfer requests: a line still to collect, and one collected (the value 1).
+        Pendiente = STLSolicitada
+        Recogida = 1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -163,6 +166,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         activar_mov = Eliminar
         ' The production part's name: undoing (deleting) a movement.
         actBorratMov = Eliminar
+        ' The POS transfer receipts: a quantity change, and a movement re-dated to its receipt.
+        Actualizar = Corregir
+        ValidarMovimiento = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -354,6 +360,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         GCL = ClienteGrupo
         GPR = ProveedorGrupo
         CEP = EfectosProveedor
+        ' The own banks' screen: an account in the banks' range (BancoPropio).
+        DesglRangoBanco = BancoPropio
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -409,6 +417,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Automatico
         Manual
         NoInicializado = -1
+        ' The bank extracts' name for either kind (no filter).
+        Todos = NoInicializado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -546,6 +556,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpCobroPeriodo = 3
         tpPagoPeriodo = 4
         tpRemesa = 5
+        ' The treasury-by-bank screen's names (Ninguno: no detail) and its detail dialog's: pending
+        ' before the start date, due in the period (collections, payments) and remitted.
+        Ninguno = 0
+        CobrosAtrasado = tpCobroAtrasado
+        edNumvtosPendientesAyerPantallaCacheFinanciero = tpCobroAtrasado
+        PagosAtrasados = tpPagoAtrasado
+        edNumvtosPendientesAyerPantallaCajas = tpPagoAtrasado
+        CobrosPeriodo = tpCobroPeriodo
+        edNumvtosVencidosHoyPantallaCacheFinanciero = tpCobroPeriodo
+        PagosPeriodo = tpPagoPeriodo
+        edNumvtosVencidosHoyPantallaCajas = tpPagoPeriodo
+        Remesas = tpRemesa
+        edResultadoListadoRemesa = tpRemesa
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -565,6 +588,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoDocumento
         tdTicket
         tdFactura
+        ' The POS: a ticket (a simplified invoice), an invoice, a delivery note.
+        Ticket = tdTicket
+        factTicket = tdTicket
+        FacturaSimplificada = tdTicket
+        Factura = tdFactura
+        Albaran = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -581,6 +610,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AlbaranVentaAlquiler
         ProgramaVenta
         Articulo
+        ' The purchase offers query's name for the purchase orders it creates.
+        Pedido = PedidoCompra
+        ' The purchase planning's (048) names of the requests and orders it creates.
+        enumtdSolicitudCompra = SolicitudCompra
+        enumtdPedidoCompra = PedidoCompra
+        ' ... and the work orders' invoicing's name for the sales invoices it creates (041).
+        FactureVenta = FacturaVenta
 
     End Enum
 End Namespace
@@ -632,6 +668,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tfCertificacion
         tfPromocionObra
         tfPromocionObraFinal
+        ' The work orders' invoicing's name for an ordinary invoice (041).
+        Normal = tfNormal
     End Enum
 End Namespace
 
@@ -685,6 +723,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tgCompra
         tgInversion = 3
         tgTodo
+        ' The VAT books' names for them.
+        Gasto = tgGasto : Compra = tgCompra : Inversion = tgInversion : Inversión = tgInversion : Todo = tgTodo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -841,6 +881,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tmcEntrada
         Compra = 0
         Venta = 1
+        ' The POS till: money paid out (Pago, Egreso) and taken in (Cobro, Ingreso).
+        Pago = tmcSalida
+        Egreso = tmcSalida
+        Cobro = tmcEntrada
+        Ingreso = tmcEntrada
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -857,6 +902,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cMontaje = tpObra
         Replanteable = tpObra
         Alquiler = tpalquiler
+        ' The purchase planning's (048) name of a rental work.
+        ObraAlquiler = tpalquiler
         enumTipoObraAlq = tpalquiler
         omtmAlquiler = tpalquiler
         toAlquiler = tpalquiler
@@ -903,6 +950,30 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PedidoVenta = Pedidos
         pvcPedido = Pedidos
         ProgramaVenta = Programas
+        ' The purchase planning screens' (048) names: a reorder point row (tplBaseDatos), the
+        ' material of a project or a maintenance work (tprFabricacionEnCurso, tprFabricacionOF, OBA,
+        ' MNT, OT, NecesidadOT), a sales order (tprPedidoCliente, PedidoLinea, NecesidadPed), a
+        ' purchase order in progress (PedVentaLinea), a manufacturing order's need (NeceProd), a
+        ' purchase request (SolCliente), a forecast, a programme and a transfer request.
+        tplBaseDatos = PuntoPedido
+        tprFabricacionEnCurso = Obras
+        tprFabricacionOF = Mnto
+        tprPedidoCliente = Pedidos
+        OBA = Obras
+        MNT = Mnto
+        OT = ExpMnto
+        NecesidadOT = ExpMnto
+        PedVentaLinea = ComprasenCurso
+        NeceProd = ExpOrdenes
+        PedidoLinea = Pedidos
+        NecesidadPed = ExpPedidos
+        SolCliente = SolicitudCompra
+        Prevision = Previsiones
+        PrevCliente = ExpPrevisiones
+        CampaniaCab = ProgramasCompras
+        CampaniaCliente = ExpProgramas
+        SCTRANS = SolicitudTransferencia
+        NecesidadTrans = ExpSolicitudTransferencia
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1079,6 +1150,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         aComprado = 1
         aFabricados = 0
         aTodos = 2
+        ' The reorder point screen's (048) names.
+        Comprado = aComprado
+        Fabricado = aFabricados
+        Todos = aTodos
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1131,6 +1206,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' movement cancelled.
         Recibido = aclActualizado
         Anulado = 3
+        ' The purchase delivery note stock update's (111) names for a line not yet in stock.
+        NoActualizado = aclNoActualizado
+        SinActualizar = aclNoActualizado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1142,6 +1220,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         aclRealquiler
         ' A subcontracted operation's line, whose material is discounted from the supplier's stock.
         LineaADescontar = aclSubcontratacion
+        ' The receipt and stock update screens' (214, 111) names.
+        Kit = aclKit
+        Componente = aclComponente
+        Subcontratacion = aclSubcontratacion
+        ' The purchase programme screen's (194) names: a product line and a component line.
+        Producto = aclNormal
+        clAlbaranTipoComponente = aclComponente
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1159,6 +1244,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         avcParcFacturado
         avcFacturado
         avcNoFacturable
+        ' The POS: an invoiced ticket, a parked ticket, a note reversed against an advance.
+        Facturado = avcFacturado
+        Aparcado = 4
+        RevAnticipo = 5
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1186,6 +1275,23 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         NoGestionadoStock = avlSinGestion
         ' The permanent inventory's sales posting (039): the line's stock delivered.
         StockEntregado = avlActualizado
+        ' The purchase delivery note stock update's (111) name for a line not yet in stock.
+        SinActualizar = avlNoActualizado
+        ' The POS: a line posted, one to post, one whose location went negative, a returned
+        ' (cancelled) line; the pending transfers' firm (posted) and forecast (unposted) stock.
+        Actualizado = avlActualizado
+        Actualizar = avlNoActualizado
+        UbicacioNegativa = 3
+        Anulada = 4
+        esFirme = avlActualizado
+        esPrevision = avlNoActualizado
+        ' The maintenance material lines' stock situations (041): the stock moved out (sold), returned
+        ' (as the POS's returned line), the company's own, received, and broken (averiados).
+        Vendido = stkEstadoVendido
+        Devuelto = Anulada
+        Propio = 5
+        Recibido = 6
+        Averiados = 7
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1194,6 +1300,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         avlKit
         avlComponente
         avlFantasma
+        ' The purchase programme screen's (194) name of a component line.
+        Componente = avlComponente
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1316,6 +1424,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Mensual = cpMes
         Anual = cpAño
         cpAnyo = cpAño
+        ' A preventive's asset planned by its component's durability (041), not by a date period.
+        ComponenteDurabilidad = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1708,6 +1818,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' project, maintenance, and (new) a commercial campaign, a consumption query, a direct order,
         ' a budget.
         ofPedido = ofoPedidoVenta
+        ' The reorder point's orders (048): made from the stock below its reorder point.
+        Planificador = ofoStockPuntoPedido
         ofPreviaMRP = ofoExplosionOrden
         ofObra = ofoObra
         ofMantenimiento = ofoMantenimiento

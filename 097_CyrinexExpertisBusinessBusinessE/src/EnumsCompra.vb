@@ -12,6 +12,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Confirmada = 1
         Adjudicada = 2
         Rechazada = 3
+        ' The offer screens' names (211): an open offer (draft, in progress), one whose lines are all confirmed (presented, completed), awarded, and closed (a final state kept like a rejected one).
+        Borrador = Pendiente
+        Abierto = Pendiente
+        enumOfertaEnCurso = Pendiente
+        Presentada = Confirmada
+        enumofCompletadas = Confirmada
+        enumofAdjudicada = Adjudicada
+        Cerrada = Rechazada
+        enumofCerrada = Rechazada
     End Enum
 
     ''' <summary>

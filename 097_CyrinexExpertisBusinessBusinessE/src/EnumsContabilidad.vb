@@ -230,6 +230,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         [True] = 1
         ' The item queries' name for either (no filter).
         Indiferente = NoInicializado
+        ' ... and the purchase offers query's (the yes/no filters left off).
+        NoIndefinido = NoInicializado
+        ' ... and the fixed-asset queries' (037: location, purchase invoice investments).
+        Nulo = NoInicializado : Indeterminado = NoInicializado
         ' ... and the stock and shipment queries' names for it; their names for no and yes.
         Todos = NoInicializado
         All = NoInicializado
@@ -246,6 +250,23 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Positivo = Si
         ' ... and the calibration equipment query's (202: active only).
         Verdadero = Si
+        ' The POS tariff flag's name for not set.
+        NotDefine = NoInicializado
+        ' ... and the treasury screens' names: yes (siBool, Yes, One, uno, SiPrudencia), no (cero,
+        ' NoPrudencia) and no filter (dos, booWhite: the blank choice).
+        siBool = Si
+        Yes = Si
+        One = Si
+        uno = Si
+        SiPrudencia = Si
+        cero = No
+        NoPrudencia = No
+        dos = NoInicializado
+        booWhite = NoInicializado
+        ' ... and the VAT books' names: yes (Siempre, Cierto), no (Nunca) and no filter (Ambos, Todo, NC).
+        Siempre = Si : Cierto = Si : Nunca = No : Ambos = NoInicializado : Todo = NoInicializado : NC = NoInicializado
+        ' ... and the maintenance queries' name for no filter (041).
+        Both = NoInicializado
     End Enum
 
     ''' <summary>Situation of a collection (tbCobro.Situacion).</summary>

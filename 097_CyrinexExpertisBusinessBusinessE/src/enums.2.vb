@@ -95,11 +95,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumpceTipoCoste
         pceSimulacion
         pcePresupuesto
+        cReal = pceSimulacion : cTeórico = pcePresupuesto : Simulado = pceSimulacion : Estimado = pcePresupuesto
     End Enum
 
     Public Enum enumpceFuente
         pceArticulo
         pcePreSim
+        Articulos = pceArticulo : PresupuestoSimulacion = pcePreSim
     End Enum
 
     Public Enum enumstdCriterioValoracion
@@ -123,6 +125,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         odTMH = Horas
         odTMI = Minutos
         odTMS = Segundos
+        ' The maintenance work reports' name for the hour (041).
+        enumUDTiempoHora = Horas
     End Enum
 
     Public Enum enumplEstadoLinea
@@ -179,6 +183,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         pclCerrado
         ' The availability screen's name for a line closed before it was received in full.
         Anulado = pclCerrado
+        ' The order receipt screen's (214) names: an order issued or sent (nothing received yet),
+        ' partly received, and closed.
+        Emitido = pclpedido
+        Enviado = pclpedido
+        Recibido = pclparcservido
+        Cerrado = pclCerrado
     End Enum
 
     Public Enum enumpvlEstado
@@ -191,6 +201,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Presupuesto = 4
         ' The availability screen's name for a line served in full.
         Servido = pvlServido
+        ' The POS orders query's names: a line attended (served) and one cancelled (closed).
+        Atendido = pvlServido
+        Anulado = pvlCerrado
     End Enum
 
     Public Enum enumpvcEstado
@@ -205,6 +218,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The production planning's (079) name for the priority of the orders it creates: the
         ' normal one.
         Y = pvcMedia
+        ' ... and the reorder point's (048).
+        PrioridadNormal = pvcMedia
     End Enum
 
     Public Enum enumtaTipoAnalitica
@@ -295,6 +310,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         pdDireccionPedido
         pdDireccionFactura
         pdDireccionPago
+        ' The purchase programme screen's (194) name of an order address.
+        Direccion = pdDireccionPedido
     End Enum
 
     ''' <summary>
@@ -460,6 +477,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpZona
         tpClienteTipoFamiliaSubFamilia
         tpClienteTipoFamiliaSubFamiliaFormato
+        ' The purchase planning's launch (048): forecasts by customer.
+        tpTipoPrevisionCliente = tpPorCliente
     End Enum
 
     Public Enum enumpcEstadoPrograma
@@ -476,6 +495,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Consumo = 1
         Entrada = 2
         TipoEntrada = 2
+        ' The POS transfers: the exit from the source warehouse.
+        Salida = tpmOutput
     End Enum
 
 End Namespace

@@ -83,7 +83,7 @@ Public Class frmUpdateParameters
     Private Sub CargarDatos()
         Dim oBus As New Parametro
         ' Only rows whose IDParametro starts with "347" are loaded and later saved.
-        Dim dtParam As DataTable = oBus.Filter(Nothing, "LEFT(IDParametro,3)='347'", Nothing)
+        Dim dtParam As DataTable = oBus.Filter(, "LEFT(IDParametro,3)='347'")
         If Not dtParam Is Nothing AndAlso dtParam.Rows.Count > 0 Then
             Dim drParam() As DataRow = dtParam.Select("IDParametro='347TSOPORT'")
             Dim strValor As String = ObtenerValorFila(drParam)

@@ -138,17 +138,17 @@ Public Class CIExtractos
         ' its mirrored negative range. With 100 and 500 the filter is (Imp >= 100 AND Imp <= 500)
         ' OR (Imp <= -100 AND Imp >= -500). A zero bound is treated as not set, so only 100 gives
         ' Imp >= 100 OR Imp <= -100.
-        If fwiImporteDesde.Value <> 0 OrElse fwiImporteHasta.Value <> 0 Then
+        If Nz(fwiImporteDesde.Value, 0) <> 0 OrElse Nz(fwiImporteHasta.Value, 0) <> 0 Then
             fltImporte = New Filter(FilterUnionOperator.Or)
             fltD = New Filter
             fltH = New Filter
 
-            If fwiImporteDesde.Value <> 0 Then
+            If Nz(fwiImporteDesde.Value, 0) <> 0 Then
                 fltD.Add(New NumberFilterItem(strCampoImporte, FilterOperator.GreaterThanOrEqual, fwiImporteDesde.Value))
                 fltH.Add(New NumberFilterItem(strCampoImporte, FilterOperator.LessThanOrEqual, fwiImporteDesde.Value * -1))
             End If
 
-            If fwiImporteHasta.Value <> 0 Then
+            If Nz(fwiImporteHasta.Value, 0) <> 0 Then
                 fltH.Add(New NumberFilterItem(strCampoImporte, FilterOperator.GreaterThanOrEqual, fwiImporteHasta.Value * -1))
                 fltD.Add(New NumberFilterItem(strCampoImporte, FilterOperator.LessThanOrEqual, fwiImporteHasta.Value))
             End If

@@ -13,7 +13,7 @@ namespace Cyrinex.Expertis.Business.General
     /// Numerico counters give the bare number. tbEntidadContador says which counters an entity may
     /// use and which one is its default (Predeterminado).
     /// </summary>
-    public class Contador : BusinessHelper
+    public partial class Contador : BusinessHelper
     {
         private const string cnEntidad = "tbMaestroContador";
         private const string cnEntidadContador = "tbEntidadContador";
@@ -68,7 +68,7 @@ namespace Cyrinex.Expertis.Business.General
         /// TargetField already holds in the entity's table.
         /// </summary>
         [Serializable]
-        public class DatosCounterValue
+        public partial class DatosCounterValue
         {
             public string IDCounter;
             public BusinessHelper TargetClass;

@@ -135,7 +135,7 @@ namespace Cyrinex.Expertis.Business.General
         public bool GestionDobleUnidad() { return Logico("DOBLEUD"); }
         public bool GestionBodegas() { return Logico("BODEGAS"); }
         public bool ContabilidadMultiple() { return Logico("CONTMULT"); }
-        public string CAnaliticPredet() { return Texto("CANALPRED"); }
+        public bool CAnaliticPredet() { return Logico("CANALPRED"); }
         public bool Contabilidad() { return Logico("CONTABIL"); }
         public string PecPredeterminado() { return Texto("PECPRED"); }
         public string HoraPred() { return Texto("HORAPRED"); }

@@ -49,7 +49,7 @@ namespace Cyrinex.Expertis.Business.General
         public string ContadorProvisionalTPV { get { return Valor("CPT", p => p.ContadorProvisionalTPV()); } }
         public string OperacionRecuperacionPorDefecto { get { return Valor("ORD", p => p.OperacionRecuperacionPorDefecto()); } }
         public string ServidorTimeStampCert { get { return Valor("TSA", p => p.ServidorTimeStampCert()); } }
-        public bool CAnaliticPredet { get { return Valor("CAP", p => p.CAnaliticPredet().Length > 0); } }
+        public bool CAnaliticPredet { get { return Valor("CAP", p => p.CAnaliticPredet()); } }
         public string CCCliente { get { return Valor("CCC", p => p.CCCliente()); } }
         public string CCClienteGrupo { get { return Valor("CCCG", p => p.CCClienteGrupo()); } }
         public string CCClienteAnticipo { get { return Valor("CCCA", p => p.CCClienteAnticipo()); } }

@@ -124,7 +124,7 @@ Public Class CtlPagoReten
         e.Filter.Add("IDTipoFactura", Expertis.Engine.FilterOperator.Equal, Me.cboTipoFactura.Value, Expertis.Engine.FilterType.[Numeric])
         ' A value is required before the comparison; with nothing selected no representative
         ' filter is added.
-        If Me.cboRepresentantes.SelectedIndex <> -1 AndAlso Nz(Me.cboRepresentantes.Value, enumBoolean.True) <> enumBoolean.True Then
+        If Me.cboRepresentantes.SelectedIndex <> -1 AndAlso Nz(Me.cboRepresentantes.Value, enumBoolean.NoInicializado) <> enumBoolean.NoInicializado Then
             e.Filter.Add("EsRepresentante", FilterOperator.Equal, Me.cboRepresentantes.Value, FilterType.[Boolean])
         End If
     End Sub

@@ -32,7 +32,7 @@ namespace Janus.Windows.GridEX
     public enum GroupMode { Default, Collapsed, Expanded }
     public enum ColumnBoundMode { Bound, Unbound, UnboundFetch }
     public enum SelectionMode { SingleSelection, MultipleSelection, MultipleSelectionSameTable }
-    public enum ImageSource { Disk, ImageIndex, ImageList, ImageStream }
+    public enum ImageSource { Disk, ImageIndex, ImageList, ImageStream, Default }
     public enum FilterMode { Automatic, Advanced, None }
     public enum ScrollBars { Automatic, Both, None, Vertical }
     public enum UpDownStyle { AllowUpDown }

@@ -63,6 +63,12 @@ namespace Janus.Windows.EditControls
             get { return TextAlign == ContentAlignment.MiddleRight ? TextAlignment.Far : TextAlign == ContentAlignment.MiddleCenter ? TextAlignment.Center : TextAlignment.Near; }
             set { TextAlign = value == TextAlignment.Far ? ContentAlignment.MiddleRight : value == TextAlignment.Center ? ContentAlignment.MiddleCenter : ContentAlignment.MiddleLeft; }
         }
+        /// <summary>Where the image stands in the control's width (near, centred, far): WinForms' ImageAlign.</summary>
+        public ImageHorizontalAlignment ImageAlignment
+        {
+            get { return ImageAlign == ContentAlignment.MiddleRight ? ImageHorizontalAlignment.Far : ImageAlign == ContentAlignment.MiddleCenter ? ImageHorizontalAlignment.Center : ImageHorizontalAlignment.Near; }
+            set { ImageAlign = value == ImageHorizontalAlignment.Far ? ContentAlignment.MiddleRight : value == ImageHorizontalAlignment.Center ? ContentAlignment.MiddleCenter : ContentAlignment.MiddleLeft; }
+        }
         public object BindableValue
         {
             get { return CheckState == CheckState.Checked ? CheckedValue : CheckState == CheckState.Indeterminate ? IndeterminatedValue : UncheckedValue; }

@@ -264,6 +264,8 @@ namespace Janus.Windows.GridEX.EditControls
         string displayMember, valueMember;
         public string ValueMember { get { return valueMember; } set { valueMember = value; Bind(); } }
         public void SetDataBinding(object dataSource, string dataMember) { this.dataSource = dataSource; this.dataMember = dataMember; Bind(); }
+        /// <summary>The number of characters the combo's text holds (0: nothing chosen or typed).</summary>
+        public int TextLength { get { return cb.Text.Length; } }
 
         bool binding;
         void Bind()

@@ -1140,6 +1140,14 @@ namespace Janus.Windows.GridEX
             return l.ToArray();
         }
         public int FindAll(GridEXColumn column, ConditionOperator conditionOperator, object value1, object value2) { return FindAll(column, conditionOperator, value1).Length; }
+        // Selects every row that meets the condition (and only those); the number selected.
+        public int FindAll(GridEXFilterCondition condition)
+        {
+            SelectedItems.Clear();
+            int n = 0;
+            for (int i = 0; i < bs.Count; i++) if (condition == null || condition.Evaluate(GetRow(i))) { SelectedItems.Add(i); n++; }
+            return n;
+        }
 
         internal void AutoSizeColumn(GridEXColumn c)
         {
@@ -1188,6 +1196,8 @@ namespace Janus.Windows.GridEX
         public event EndCustomEditEventHandler EndCustomEdit;
         public event GetChildListEventHandler GetChildList;
         public event DropDownHideEventHandler DropDownHide;
+        // A combo cell's list drops down (the column whose list opens); handlers may refill that list.
+        public event ColumnActionEventHandler DropDown;
         public event RowActionEventHandler RowDoubleClick;
         public event RowActionEventHandler RowEditCanceled;
         public event EventHandler SortKeysChanged;
@@ -1224,6 +1234,8 @@ namespace Janus.Windows.GridEX
         protected virtual void OnEndCustomEdit(EndCustomEditEventArgs e) { EndCustomEdit?.Invoke(this, e); }
         protected virtual void OnGetChildList(GetChildListEventArgs e) { GetChildList?.Invoke(this, e); }
         protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
+        protected virtual void OnDropDown(ColumnActionEventArgs e) { DropDown?.Invoke(this, e); }
+        void EditCombo_DropDown(object s, EventArgs e) { if (dgv.CurrentCell != null && dgv.CurrentCell.OwningColumn.Tag is GridEXColumn c) OnDropDown(new ColumnActionEventArgs(c)); }
         protected virtual void OnRowDoubleClick(RowActionEventArgs e) { RowDoubleClick?.Invoke(this, e); }
         protected virtual void OnRowEditCanceled(RowActionEventArgs e) { RowEditCanceled?.Invoke(this, e); }
         protected virtual void OnSortKeysChanged(EventArgs e) { SortKeysChanged?.Invoke(this, e); }
@@ -1239,6 +1251,7 @@ namespace Janus.Windows.GridEX
         void Wire()
         {
             dgv.CellBeginEdit += Dgv_CellBeginEdit;
+            dgv.EditingControlShowing += (s, e) => { if (e.Control is ComboBox cb) { cb.DropDown -= EditCombo_DropDown; cb.DropDown += EditCombo_DropDown; } };
             dgv.CellValidating += Dgv_CellValidating;
             dgv.CellParsing += Dgv_CellParsing;
             dgv.CellValueChanged += Dgv_CellValueChanged;
@@ -1485,6 +1498,9 @@ namespace Janus.Windows.GridEX
             if (e.RowIndex < 0) return;
             var c = ColumnOfDgv(e.ColumnIndex);
             if (c == null) return;
+            // An image column over a field that holds no image (a memo's text) shows no picture of it.
+            if (dgv.Columns[e.ColumnIndex] is DataGridViewImageColumn && !(e.Value is System.Drawing.Image) && !(e.Value is byte[]))
+            { e.Value = null; e.FormattingApplied = true; }
             GridEXRow row;
             formattedRows.TryGetValue(e.RowIndex, out row);
             if (row == null || e.RowIndex >= bs.Count || !ReferenceEquals(row.item, bs[e.RowIndex])) row = e.RowIndex < bs.Count ? GetRow(e.RowIndex) : null;

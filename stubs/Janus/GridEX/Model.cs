@@ -216,7 +216,7 @@ namespace Janus.Windows.GridEX
         }
         public int Width { get { return width; } set { width = value; Changed(false); } }
         public EditType EditType { get { return editType; } set { editType = value; Changed(true); } }
-        public EditType EditTypeResolved { get { return editType == EditType.Default ? EditType.TextBox : editType; } }
+        public EditType EditTypeResolved { get { return editType == EditType.Default ? EditType.TextBox : editType; } set { EditType = value; } }
         public ColumnType ColumnType { get { return columnType; } set { columnType = value; Changed(true); } }
         public ButtonStyle ButtonStyle { get { return buttonStyle; } set { buttonStyle = value; Changed(false); } }
         public CellButtonDisplayMode ButtonDisplayMode { get; set; }
@@ -504,6 +504,8 @@ namespace Janus.Windows.GridEX
         public string Key { get; set; }
         public GridEXFilterConditionCollection Conditions { get { return conditions; } }
         public void AddCondition(GridEXFilterCondition condition) { conditions.Add(condition); }
+        // A new empty condition at the end of Conditions, set through Conditions(i) afterwards.
+        public void AddCondition() { conditions.Add(new GridEXFilterCondition()); }
         public void Clear() { conditions.Clear(); Column = null; Value1 = null; Value2 = null; }
 
         /// <summary>True when the row's values meet this condition and its nested ones.</summary>

@@ -175,9 +175,12 @@ namespace Janus.Windows.UI.Dock
     }
 
     /// <summary>The content area of a UIPanel.</summary>
-    public class UIPanelInnerContainer : Panel
+    public class UIPanelInnerContainer : Panel, ISupportInitialize
     {
         public UIPanelInnerContainer() { }
+        // The designer brackets its settings with these (as for the panel it belongs to): its layout waits till they are all made.
+        public void BeginInit() { SuspendLayout(); }
+        public void EndInit() { ResumeLayout(); }
     }
 
     /// <summary>Panels of a group or manager.</summary>
