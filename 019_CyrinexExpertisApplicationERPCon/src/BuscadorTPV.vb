@@ -199,7 +199,7 @@ Public Class BuscadorTPV
                 'Realizamos la búsqueda
                 For Each MTerm As String In MLstTerms
 
-                    Dim MTable As DataTable = MEngine.Filter(Me.mViewName, , MTerm, , , False)
+                    Dim MTable As DataTable = MEngine.Filter(Me.mViewName, "*", MTerm, , , False)
 
                     ' Tables with no rows are left out, so a term without matches does not take
                     ' part in the intersection.

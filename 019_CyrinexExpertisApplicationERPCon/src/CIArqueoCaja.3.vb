@@ -200,7 +200,7 @@ Partial Public Class CIArqueoCaja
         If Not DtMaquinas Is Nothing AndAlso DtMaquinas.Rows.Count > 0 Then
             ' 2009.06.18. Si no hay ningun pc lo de abajo no se cumple nunca
 
-            Dim rowsMaq As DataRow() = DtMaquinas.Select("IDTPV = '" & Replace(ExpertisApp.ComputerName(), "'", "''") & "'")
+            Dim rowsMaq As DataRow() = DtMaquinas.Select("IDTPV = '" & Strings.Replace(ExpertisApp.ComputerName(), "'", "''") & "'")
             ' The current computer is always added to the list, so setting the terminal combo to
             ' this computer's name finds a matching entry.
             If rowsMaq.Length <= 0 Then
@@ -302,7 +302,7 @@ Partial Public Class CIArqueoCaja
                     If Length(paramConex.DataBase) > 0 Then
                         ' When tickets are pending and the user answers No, no dialog opens. The
                         ' final count is refused until the local tickets reach the server.
-                        If (New SincronizacionTPV()).ComprobarTicketsPendientes(datosConexion) Then
+                        If ExpertisApp.ExecuteTask(Of Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc, Boolean)(AddressOf SincronizacionTPV.ComprobarTicketsPendientes, datosConexion.ParaSincronizacion()) Then
                             ' The | in the text is filled by the trailing argument: vbCrLf here
                             ' gives a line break, and ContadorSinc below gives the count.
                             If ExpertisApp.GenerateMessage("Tiene tickets pendientes de sincronizar sin los cuales no se puede realizar el Saldo Final de Caja.|¿Desea Actualizarlos?",
@@ -316,7 +316,7 @@ Partial Public Class CIArqueoCaja
                                     ' Start runs CopyAlbaranesProc behind a progress form. Its
                                     ' result is read as the number of delivery notes copied, which
                                     ' the next message reports.
-                                    Dim ContadorSinc As Integer = CType(ProgresoProceso.Start(New ThreadStart(AddressOf CopyAlbaranesProc), Nothing, Mensaje, Titulo), Integer)
+                                    Dim ContadorSinc As Integer = CType(ProgresoProceso.Start(New Func(Of Integer)(AddressOf CopyAlbaranesProc), Nothing, Mensaje, Titulo), Integer)
                                     ExpertisApp.GenerateMessage("Se han copiado | Albaranes.", MessageBoxButtons.OK, MessageBoxIcon.Information, ContadorSinc)
 
                                     Dim oFSaldoFinalCaja As New frmSaldoFinalCaja

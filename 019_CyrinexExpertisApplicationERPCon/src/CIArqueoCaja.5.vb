@@ -79,7 +79,7 @@ Partial Public Class CIArqueoCaja
 
         'Lanzamos el proceso
         Dim oSincTpv As New SincronizacionTPV
-        Return oSincTpv.CopiarAlbaranesLocales(oParamFiltro)
+        Return ExpertisApp.ExecuteTask(Of Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc, Integer)(AddressOf SincronizacionTPV.CopiarAlbaranesLocales, oParamFiltro.ParaSincronizacion())
     End Function
 
     ''' <summary>

@@ -48,7 +48,7 @@ Partial Public Class CIArqueoCajaTPV
                         ' With pending tickets, the count only opens if the user answers Yes and
                         ' the local connection validates. Answering No shows nothing further and
                         ' leaves without opening the count.
-                        If clsSincronizacion.ComprobarTicketsPendientes(selMaquina) = True Then
+                        If ExpertisApp.ExecuteTask(Of Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc, Boolean)(AddressOf SincronizacionTPV.ComprobarTicketsPendientes, selMaquina.ParaSincronizacion()) = True Then
                             If ExpertisApp.GenerateMessage("Tiene tickets pendientes de sincronizar sin los cuales no se puede realizar el Saldo Final de Caja.|¿Desea Actualizarlos?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, vbNewLine) = Windows.Forms.DialogResult.Yes Then
                                 If General.ValidarParametrosConexionLocal(dtPrmLocal) = True Then
                                     ' Pending tickets are copied before the count so the count

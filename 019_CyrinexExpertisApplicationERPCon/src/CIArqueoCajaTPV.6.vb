@@ -74,7 +74,7 @@ Partial Public Class CIArqueoCajaTPV
         fConfSinc.Fecha = CDate(Me.ClbFechaCierre.Value)
         If fConfSinc.LoadForm() = DialogResult.OK Then
             FilMaquinaSincParam = New ParametrosConexionLocalTPV.DataFilMaquinaSinc(CStr(Me.AdvCentroGestion.Value), MIDMaquina, fConfSinc.IDCierre)
-            TotalAlbaranes = New SincronizacionTPV().CopiarAlbaranesLocales(FilMaquinaSincParam)
+            TotalAlbaranes = ExpertisApp.ExecuteTask(Of Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc, Integer)(AddressOf SincronizacionTPV.CopiarAlbaranesLocales, FilMaquinaSincParam.ParaSincronizacion())
             Return TotalAlbaranes
         End If
         ' Cancelling the closing dialog counts as zero tickets copied, and that 0 is what the

@@ -503,7 +503,7 @@ Partial Public Class ControlVentas
         Me.FlowPnlFamilias.Controls.Clear()
 
         ' Families come sorted by IDFamilia.
-        dt = be.Filter("vFrmMntoTPVImgFamilia", , , "IDFamilia", False, False)
+        dt = be.Filter("vFrmMntoTPVImgFamilia", CType(Nothing, IFilter), , "IDFamilia", False, False)
 
         For Each row As DataRow In dt.Select()
 

@@ -274,7 +274,7 @@ Partial Public Class ControlVentas
 
     Private Function ComprobarTicketGenerado() As Boolean
         ' Runs the ticket lookup through ExpertisApp.ExecuteTask, using the sale's IDAlbaran.
-        Return ExpertisApp.ExecuteTask(Of Integer, Boolean)(AddressOf General.ComprobarTicketsGenerados, CInt(Me.CurrentRow("IDAlbaran")))
+        Return ExpertisApp.ExecuteTask(Of Integer, Boolean)(AddressOf Business.TPV.General.ComprobarTicketsGenerados, CInt(Me.CurrentRow("IDAlbaran")))
     End Function
 
     Private Sub ComprobarEstadoVentana()

@@ -115,19 +115,19 @@ Partial Public Class ControlVentas
             For Each itemRow In dttickettpv.Select
                 ' The column widths are 18+3+8+8 plus three single spaces, which makes 40 and
                 ' matches the dashed rule. Left cuts longer values so the columns never shift.
-                Ticket.AppendLine(Left(String.Format("{0,-18}", itemRow.Item("DescArticulo")), 18) & " " & Left(String.Format("{0,3}", Format(itemRow.Item("QServida"), "#0")), 3) & " " & Left(String.Format("{0,8}", Format(itemRow.Item("PVP"), "#,0.00")), 8) & " " & Left(String.Format("{0,8}", Format(itemRow.Item("ImportePVP"), "#,0.00")), 8))
+                Ticket.AppendLine(Strings.Left(String.Format("{0,-18}", itemRow.Item("DescArticulo")), 18) & " " & Strings.Left(String.Format("{0,3}", Format(itemRow.Item("QServida"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("PVP"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("ImportePVP"), "#,0.00")), 8))
             Next
             Ticket.AppendLine("----------------------------------------")
             Ticket.AppendLine()
-            Ticket.AppendLine("   TOTAL  : " & Left(String.Format("{0,8}", Format(dttickettpv.Rows(0).Item("ImpTotal"), "#,0.00")), 8))
+            Ticket.AppendLine("   TOTAL  : " & Strings.Left(String.Format("{0,8}", Format(dttickettpv.Rows(0).Item("ImpTotal"), "#,0.00")), 8))
             ' CDbl throws on empty or non-numeric text. A zero amount paid prints the ENTREGA and
             ' CAMBIO labels with no values.
             If CDbl(Me.TxtCobrado.Text) = 0 Then
                 Ticket.AppendLine("   ENTREGA:")
                 Ticket.AppendLine("   CAMBIO :")
             Else
-                Ticket.AppendLine("   ENTREGA: " & Left(String.Format("{0,8}", Format(CDec(Me.TxtCobrado.Text), "#,0.00")), 8))
-                Ticket.AppendLine("   CAMBIO : " & Left(String.Format("{0,8}", Format(CDec(Me.TxtDevolver.Text), "#,0.00")), 8))
+                Ticket.AppendLine("   ENTREGA: " & Strings.Left(String.Format("{0,8}", Format(CDec(Me.TxtCobrado.Text), "#,0.00")), 8))
+                Ticket.AppendLine("   CAMBIO : " & Strings.Left(String.Format("{0,8}", Format(CDec(Me.TxtDevolver.Text), "#,0.00")), 8))
             End If
 
             Ticket.AppendLine()
@@ -136,7 +136,7 @@ Partial Public Class ControlVentas
             For Each itemRow In dtTipoIVA.Select
                 ' This line is 8 leading spaces + 8 + 2 + 4 + 2 + 8, which makes 32 characters.
                 ' The rate shows at most 4 characters, for example "21.00" becomes "21.0".
-                Ticket.AppendLine("        " & Left(String.Format("{0,8}", Format(itemRow.Item("BaseImponible"), "#,0.00")), 8) & "  " & Left(String.Format("{0,4}", Format(itemRow.Item("factor"), "#.00")), 4) & "  " & Left(String.Format("{0,8}", Format(itemRow.Item("Importe"), "#,0.00")), 8))
+                Ticket.AppendLine("        " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("BaseImponible"), "#,0.00")), 8) & "  " & Strings.Left(String.Format("{0,4}", Format(itemRow.Item("factor"), "#.00")), 4) & "  " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("Importe"), "#,0.00")), 8))
             Next
             'Buscar forma de pago
             Ticket.AppendLine()
@@ -145,7 +145,7 @@ Partial Public Class ControlVentas
             For Each itemRow In dtFormasCobro.Select
                 ' The description takes 20 columns, then one space, then the amount in 10 columns,
                 ' which makes 31.
-                Ticket.AppendLine(Left(String.Format("{0,-20}", itemRow.Item("DescFormaPago")), 20) & " " & Left(String.Format("{0,10}", Format(itemRow.Item("Importe"), "#,0.00")), 10))
+                Ticket.AppendLine(Strings.Left(String.Format("{0,-20}", itemRow.Item("DescFormaPago")), 20) & " " & Strings.Left(String.Format("{0,10}", Format(itemRow.Item("Importe"), "#,0.00")), 10))
             Next
 
             Ticket.AppendLine()
@@ -204,30 +204,30 @@ Partial Public Class ControlVentas
             f.WriteLine("ARTICULO           CANT. PRECIO    TOTAL")
             f.WriteLine("----------------------------------------")
             For Each itemRow In dttickettpv.Select
-                f.WriteLine(Left(String.Format("{0,-18}", itemRow.Item("DescArticulo")), 18) & " " & Left(String.Format("{0,3}", Format(itemRow.Item("QServida"), "#0")), 3) & " " & Left(String.Format("{0,8}", Format(itemRow.Item("PVP"), "#,0.00")), 8) & " " & Left(String.Format("{0,8}", Format(itemRow.Item("ImportePVP"), "#,0.00")), 8))
+                f.WriteLine(Strings.Left(String.Format("{0,-18}", itemRow.Item("DescArticulo")), 18) & " " & Strings.Left(String.Format("{0,3}", Format(itemRow.Item("QServida"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("PVP"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("ImportePVP"), "#,0.00")), 8))
             Next
             f.WriteLine("----------------------------------------")
             f.WriteLine()
-            f.WriteLine("   TOTAL  : " & Left(String.Format("{0,8}", Format(dttickettpv.Rows(0).Item("ImpTotal"), "#,0.00")), 8))
+            f.WriteLine("   TOTAL  : " & Strings.Left(String.Format("{0,8}", Format(dttickettpv.Rows(0).Item("ImpTotal"), "#,0.00")), 8))
             If CDbl(Me.TxtCobrado.Text) = 0 Then
                 f.WriteLine("   ENTREGA:")
                 f.WriteLine("   CAMBIO :")
             Else
-                f.WriteLine("   ENTREGA: " & Left(String.Format("{0,8}", Format(CDbl(Me.TxtCobrado.Text), "#,0.00")), 8))
-                f.WriteLine("   CAMBIO : " & Left(String.Format("{0,8}", Format(CDbl(Me.TxtDevolver.Text), "#,0.00")), 8))
+                f.WriteLine("   ENTREGA: " & Strings.Left(String.Format("{0,8}", Format(CDbl(Me.TxtCobrado.Text), "#,0.00")), 8))
+                f.WriteLine("   CAMBIO : " & Strings.Left(String.Format("{0,8}", Format(CDbl(Me.TxtDevolver.Text), "#,0.00")), 8))
             End If
             f.WriteLine()
             f.WriteLine("IVA:        BASE     %       IVA")
             f.WriteLine("----------------------------------------")
             For Each itemRow In dtTipoIVA.Select
-                f.WriteLine("        " & Left(String.Format("{0,8}", Format(itemRow.Item("BaseImponible"), "#,0.00")), 8) & "  " & Left(String.Format("{0,4}", Format(itemRow.Item("factor"), "#.00")), 4) & "  " & Left(String.Format("{0,8}", Format(itemRow.Item("Importe"), "#,0.00")), 8))
+                f.WriteLine("        " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("BaseImponible"), "#,0.00")), 8) & "  " & Strings.Left(String.Format("{0,4}", Format(itemRow.Item("factor"), "#.00")), 4) & "  " & Strings.Left(String.Format("{0,8}", Format(itemRow.Item("Importe"), "#,0.00")), 8))
             Next
             'Buscar forma de pago
             f.WriteLine()
             f.WriteLine("FORMAS DE COBRO              IMPORTE")
             f.WriteLine("----------------------------------------")
             For Each itemRow In dtFormasCobro.Select
-                f.WriteLine(Left(String.Format("{0,-20}", itemRow.Item("DescFormaPago")), 20) & " " & Left(String.Format("{0,10}", Format(itemRow.Item("Importe"), "#,0.00")), 10))
+                f.WriteLine(Strings.Left(String.Format("{0,-20}", itemRow.Item("DescFormaPago")), 20) & " " & Strings.Left(String.Format("{0,10}", Format(itemRow.Item("Importe"), "#,0.00")), 10))
             Next
 
             f.WriteLine()

@@ -38,6 +38,7 @@ Partial Public Class ControlVentas
         StandBy = 0
         Conectado = 1
         Desconectado = 2
+        SinConexion = Desconectado
     End Enum
 
     ''' <summary>
@@ -60,6 +61,9 @@ Partial Public Class ControlVentas
         Facturado
         Bloqueo
         BloqueoCargaVta
+        ' The names the screen's other version uses.
+        InicioVentana = Inicio
+        BloqueoVentana = Bloqueo
     End Enum
 
 #End Region

@@ -23,4 +23,10 @@ Public Class DataGrdColInfo
         Me.ColWidth = ColWidth
         Me.ColVisible = ColVisible
     End Sub
+    ''' <summary>A column shown (ColVisible True).</summary>
+    Public Sub New(ByVal ColID As String, _
+                   ByVal ColCaption As String, _
+                   ByVal ColWidth As Integer)
+        Me.New(ColID, ColCaption, ColWidth, True)
+    End Sub
 End Class

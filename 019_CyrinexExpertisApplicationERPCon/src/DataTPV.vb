@@ -23,6 +23,12 @@ Public Class DataTPV
     Public Enum EnumStatusForm
         Graphic
         NoGraphic
+        ' The names of the other version of the screens: a sale with its category buttons, and
+        ' a customer's card or history without them.
+        CobroNormal = Graphic
+        Venta = Graphic
+        TarjetaCliente = NoGraphic
+        Historico = NoGraphic
     End Enum
 #End Region
 

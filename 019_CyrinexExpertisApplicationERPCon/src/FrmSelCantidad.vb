@@ -118,7 +118,7 @@ Public Class FrmSelCantidad
                 If TxtCantidad.Text > 0 Then
                     TxtCantidad.Text = "-" + TxtCantidad.Text
                 Else
-                    TxtCantidad.Text = Math.Abs(TxtCantidad.Text)
+                    TxtCantidad.Text = Math.Abs(CDbl(TxtCantidad.Text))
                 End If
             Case "BtnClear"
                 If TxtCantidad.Text.Length > 0 Then
@@ -129,7 +129,7 @@ Public Class FrmSelCantidad
                 ' The text converts to Double under the current culture, so the comma works as the
                 ' decimal separator only where the culture uses it. For example, "3,456" is
                 ' rounded to 3.46.
-                MDblCantidad = Math.Round(TxtCantidad.Text, 2)
+                MDblCantidad = Math.Round(CDbl(TxtCantidad.Text), 2)
                 DialogResult = Windows.Forms.DialogResult.OK
             Case "BtnCancelar"
                 ' After cancel, Cantidad reads 0.

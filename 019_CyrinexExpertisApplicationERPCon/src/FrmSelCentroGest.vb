@@ -173,7 +173,7 @@ Public Class FrmSelCentroGest
         ' Only operators flagged VendedorTPV = 1 count as sellers, the same filter the vendor
         ' search applies.
         filtro.Add("VendedorTPV", FilterOperator.Equal, 1)
-        MDtVendedor = New General.Operario().Filter(filtro, "", "IDOperario, DescOperario")
+        MDtVendedor = New Business.General.Operario().Filter(filtro, "", "IDOperario, DescOperario")
     End Sub
 
     ''' <summary>

@@ -151,7 +151,7 @@ Public Module General
                     If CType(ctrl, AdvSearch).ButtonStyle = Janus.Windows.GridEX.EditControls.EditButtonStyle.Ellipsis Then
                         ' The icon is scaled to 32x32 so the ellipsis image matches the 32
                         ' pixel control height.
-                        Dim iconoPrism As New Icon(Resources.AdvSearchIcon, General.cnHEIGHT_CONTROLS, General.cnHEIGHT_CONTROLS)
+                        Dim iconoPrism As New Icon(Engine.UI.Resources.AdvSearchIcon, General.cnHEIGHT_CONTROLS, General.cnHEIGHT_CONTROLS)
                         CType(ctrl, AdvSearch).ButtonImage = iconoPrism.ToBitmap()
                     End If
 

@@ -212,7 +212,7 @@ Partial Public Class MntoTPV
                     GetContadorTPV()
 
                     'Obtenemos un identificador para el albaran
-                    MyDataTPV.HeaderNewRow.Rows(0).Item("IDAlbaran") = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf General.GetAutonumericTPV, Nothing)
+                    MyDataTPV.HeaderNewRow.Rows(0).Item("IDAlbaran") = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.TPV.General.GetAutonumericTPV, Nothing)
 
                     'Ejecutamos para obtener de BBDD un nuevo registro de cabecera 
                     MyDataTPV.HeaderNewRow.Rows(0).Item("IDTPV") = MyDataTPV.IDMaquina

@@ -258,11 +258,11 @@ Partial Public Class MntoTPV
             Dim oDataArticuloIntro As DataArticuloIntro
 
             'Limpiamos la cadena del articulo
-            Me.TxtCodigo.Text = Replace(Me.TxtCodigo.Text, vbCr, String.Empty)
+            Me.TxtCodigo.Text = Strings.Replace(Me.TxtCodigo.Text, vbCr, String.Empty)
             ' Line breaks and tabs are stripped so they cannot become part of the code that is
             ' parsed.
-            Me.TxtCodigo.Text = Replace(Me.TxtCodigo.Text, vbLf, String.Empty)
-            Me.TxtCodigo.Text = Replace(Me.TxtCodigo.Text, vbTab, String.Empty)
+            Me.TxtCodigo.Text = Strings.Replace(Me.TxtCodigo.Text, vbLf, String.Empty)
+            Me.TxtCodigo.Text = Strings.Replace(Me.TxtCodigo.Text, vbTab, String.Empty)
 
             If Length(Me.TxtCodigo.Text) > 0 Then
                 ' Returns Nothing when the text cannot be read as an article and quantity. The box

@@ -36,6 +36,15 @@ Public Class ParametrosConexionLocalTPV
         Public IDMaquina As Guid
         Public IDTPV As String
         Public IDCierre As Integer
+
+        ''' <summary>The same machine as the business part's synchronisation (086 SincronizacionTPV) takes it.</summary>
+        Public Function ParaSincronizacion() As Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc
+            Dim d As New Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc
+            d.IDCentroGestion = Me.IDCentroGestion
+            d.IDMaquina = Me.IDMaquina
+            d.IDTPV = Me.IDTPV
+            Return d
+        End Function
     End Class
 
     Public Function LoadParametrosMaquinaSincTPV(ByVal data As DataFilMaquinaSinc) As dataConexionLocalTPV

@@ -231,7 +231,7 @@ Public Class frmCobrar
         ' rejected. A refund of -10 set through a payment button shows entrega 10 and cambio 0,
         ' and passes. The second branch rejects a positive change with nothing handed over unless
         ' a voucher was generated.
-        If (Math.Abs(Me.NtbTotal.Text) > Me.NtbEntrega.Text AndAlso Me.NtbCambio.Text = 0) OrElse Me.NtbCambio.Text < 0 Then
+        If (Math.Abs(CDbl(Me.NtbTotal.Text)) > Me.NtbEntrega.Text AndAlso Me.NtbCambio.Text = 0) OrElse Me.NtbCambio.Text < 0 Then
             ExpertisApp.GenerateMessage("La cantidad de entrega no es válida.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         ElseIf Me.NtbEntrega.Text = 0 AndAlso Me.NtbCambio.Text > 0 AndAlso (MDtVale Is Nothing OrElse MDtVale.Rows.Count = 0) Then
@@ -305,7 +305,7 @@ Public Class frmCobrar
         updData.Name = "AlbLin"
         upd.UpdateDataInfo.Add(updData)
 
-        BE.Update(upd)
+        BE.Update(upd, Nothing)
     End Sub
 
     ''' <summary>
@@ -762,7 +762,7 @@ Public Class frmCobrar
             ' value other than the full refund is rejected, and the row always receives the whole
             ' negative total.
             If Me.TxtInputData.Text.Length > 0 AndAlso Me.TxtInputData.Text <> "0" Then
-                If Me.TxtInputData.Text <> Math.Abs(Me.NtbTotal.Text) Then
+                If Me.TxtInputData.Text <> Math.Abs(CDbl(Me.NtbTotal.Text)) Then
                     ExpertisApp.GenerateMessage("Se ha de devolver toda la cantidad en efectivo.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Me.TxtInputData.Text = CDbl(Me.NtbTotal.Text)
                 End If
@@ -831,7 +831,7 @@ Public Class frmCobrar
             End If
         Else
             If Me.TxtInputData.Text.Length > 0 AndAlso Me.TxtInputData.Text <> "0" Then
-                If Me.TxtInputData.Text <> Math.Abs(Me.NtbTotal.Text) Then
+                If Me.TxtInputData.Text <> Math.Abs(CDbl(Me.NtbTotal.Text)) Then
                     ExpertisApp.GenerateMessage("Se ha de devolver toda la cantidad en Tarjeta.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Me.TxtInputData.Text = CDbl(Me.NtbTotal.Text)
                 End If
@@ -893,7 +893,7 @@ Public Class frmCobrar
             End If
         Else 'Tenemos Devolución
             If Me.TxtInputData.Text.Length > 0 AndAlso Me.TxtInputData.Text <> "0" Then
-                If CDbl(Me.TxtInputData.Text) <> Math.Abs(Me.NtbTotal.Text) Then
+                If CDbl(Me.TxtInputData.Text) <> Math.Abs(CDbl(Me.NtbTotal.Text)) Then
                     ExpertisApp.GenerateMessage("Se ha de devolver toda la cantidad en Según Cliente.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Me.TxtInputData.Text = CDbl(Me.NtbTotal.Text)
                 End If
@@ -1230,7 +1230,7 @@ Public Class frmCobrar
             Case Is = "Restante"
                 ' Keys in what is still owed: the absolute total minus entrega, or 0 once it is
                 ' covered. A refund of -25 with nothing entered gives 25.
-                Me.TxtInputData.Text = IIf(Math.Abs(Me.NtbTotal.Text) - Me.NtbEntrega.Text > 0, Math.Abs(Me.NtbTotal.Text) - Me.NtbEntrega.Text, 0)
+                Me.TxtInputData.Text = IIf(Math.Abs(CDbl(Me.NtbTotal.Text)) - Me.NtbEntrega.Text > 0, Math.Abs(CDbl(Me.NtbTotal.Text)) - Me.NtbEntrega.Text, 0)
             ' Comprobaciones gates both paths. MEsFactura must be set before GuardarCambios
             ' because GuardarAlbaran reads it. The sale and its payments are saved before the
             ' generated and the redeemed vouchers.

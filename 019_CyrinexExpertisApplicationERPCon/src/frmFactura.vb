@@ -168,16 +168,16 @@ Public Class frmFactura
                 ' Column widths 14+1+3+1+8+1+3+1+8 add up to the 40 characters of the dashed
                 ' rule. Left cuts longer values: a price of 12345.67 formats as "12,345.67",
                 ' nine characters, and prints as "12,345.6".
-                FacturaIMP.AppendLine(Left(String.Format("{0,-14}", dr5("DescArticulo")), 14) & " " & Left(String.Format("{0,3}", Format(dr5("Cantidad"), "#0")), 3) & " " & Left(String.Format("{0,8}", Format(dr5("Precio"), "#,0.00")), 8) & " " & Left(String.Format("{0,3}", Format(dr5("Dto1"), "#0")), 3) & " " & Left(String.Format("{0,8}", Format(dr5("Importe"), "#,0.00")), 8))
+                FacturaIMP.AppendLine(Strings.Left(String.Format("{0,-14}", dr5("DescArticulo")), 14) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Cantidad"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Precio"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Dto1"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Importe"), "#,0.00")), 8))
             Next
             FacturaIMP.AppendLine("----------------------------------------")
             FacturaIMP.AppendLine()
-            FacturaIMP.AppendLine("   TOTAL  : " & Left(String.Format("{0,8}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 8))
+            FacturaIMP.AppendLine("   TOTAL  : " & Strings.Left(String.Format("{0,8}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 8))
             FacturaIMP.AppendLine()
             FacturaIMP.AppendLine("----------------------------------------")
             FacturaIMP.AppendLine("IVA:             BASE    %          IVA")
             FacturaIMP.AppendLine("----------------------------------------")
-            FacturaIMP.AppendLine(Left(String.Format("{0,-14}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 14) & "  " & String.Format("{0,3}", Format(dtFacturatpv.Rows(0)("factor"), "#0.00")) & "   " & String.Format("{0,11}", (Trim(Format(dtFacturatpv.Rows(0)("ImpIva"), "#,0.00")))))
+            FacturaIMP.AppendLine(Strings.Left(String.Format("{0,-14}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 14) & "  " & String.Format("{0,3}", Format(dtFacturatpv.Rows(0)("factor"), "#0.00")) & "   " & String.Format("{0,11}", (Trim(Format(dtFacturatpv.Rows(0)("ImpIva"), "#,0.00")))))
             FacturaIMP.AppendLine()
             FacturaIMP.AppendLine("TOTAL FACTURA:       " & LTrim(Format(dtFacturatpv.Rows(0)("ImpTotal"), "#,0.00")))
             FacturaIMP.AppendLine()
@@ -225,16 +225,16 @@ Public Class frmFactura
             OpenFicheroSplitter.WriteLine("----------------------------------------")
             Dim dr5 As DataRow
             For Each dr5 In dtFacturatpv.Rows
-                OpenFicheroSplitter.WriteLine(Left(String.Format("{0,-14}", dr5("DescArticulo")), 14) & " " & Left(String.Format("{0,3}", Format(dr5("Cantidad"), "#0")), 3) & " " & Left(String.Format("{0,8}", Format(dr5("Precio"), "#,0.00")), 8) & " " & Left(String.Format("{0,3}", Format(dr5("Dto1"), "#0")), 3) & " " & Left(String.Format("{0,8}", Format(dr5("Importe"), "#,0.00")), 8))
+                OpenFicheroSplitter.WriteLine(Strings.Left(String.Format("{0,-14}", dr5("DescArticulo")), 14) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Cantidad"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Precio"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Dto1"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Importe"), "#,0.00")), 8))
             Next
             OpenFicheroSplitter.WriteLine("----------------------------------------")
             OpenFicheroSplitter.WriteLine()
-            OpenFicheroSplitter.WriteLine("   TOTAL  : " & Left(String.Format("{0,8}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 8))
+            OpenFicheroSplitter.WriteLine("   TOTAL  : " & Strings.Left(String.Format("{0,8}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 8))
             OpenFicheroSplitter.WriteLine()
             OpenFicheroSplitter.WriteLine("----------------------------------------")
             OpenFicheroSplitter.WriteLine("IVA:             BASE    %          IVA")
             OpenFicheroSplitter.WriteLine("----------------------------------------")
-            OpenFicheroSplitter.WriteLine(Left(String.Format("{0,-14}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 14) & "  " & String.Format("{0,3}", Format(dtFacturatpv.Rows(0)("factor"), "#0.00")) & "   " & String.Format("{0,11}", (Trim(Format(dtFacturatpv.Rows(0)("ImpIva"), "#,0.00")))))
+            OpenFicheroSplitter.WriteLine(Strings.Left(String.Format("{0,-14}", Format(dtFacturatpv.Rows(0)("ImpLineas"), "#,0.00")), 14) & "  " & String.Format("{0,3}", Format(dtFacturatpv.Rows(0)("factor"), "#0.00")) & "   " & String.Format("{0,11}", (Trim(Format(dtFacturatpv.Rows(0)("ImpIva"), "#,0.00")))))
             OpenFicheroSplitter.WriteLine()
             OpenFicheroSplitter.WriteLine("TOTAL FACTURA:       " & LTrim(Format(dtFacturatpv.Rows(0)("ImpTotal"), "#,0.00")))
             OpenFicheroSplitter.WriteLine()

@@ -62,7 +62,7 @@ Public Class frmPuntosMarketing
 
         f.Add("IDTarjetaFidelizacion", IDTarjeta)
         DtPuntosCanjeables = de.Filter("vFrmMntoTFGridPuntos", f, Nothing, Nothing, False, False)
-        DtArticulosCanjeables = de.Filter("vFrmArticuloFidelizacion", Nothing, Nothing, Nothing, False, False)
+        DtArticulosCanjeables = de.Filter("vFrmArticuloFidelizacion", CType(Nothing, IFilter), Nothing, Nothing, False, False)
 
         If Not DtArticulosCanjeables Is Nothing AndAlso DtArticulosCanjeables.Rows.Count > 0 Then
             'Añadimos una columna en el datatable para poder establecer la cantidad canjeable

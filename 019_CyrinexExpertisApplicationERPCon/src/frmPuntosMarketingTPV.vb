@@ -72,7 +72,7 @@ Public Class frmPuntosMarketingTPV
         LFilter.Add("IDTarjetaFidelizacion", IDTarjeta)
 
         Dim LDTGridPuntos As DataTable = LDE.Filter("vFrmMntoTFGridPuntos", LFilter, Nothing, Nothing, False, False)
-        Dim LDTArticulos As DataTable = LDE.Filter("vFrmArticuloFidelizacion", Nothing, Nothing, Nothing, False, False)
+        Dim LDTArticulos As DataTable = LDE.Filter("vFrmArticuloFidelizacion", CType(Nothing, IFilter), Nothing, Nothing, False, False)
 
         If Not LDTArticulos Is Nothing AndAlso LDTArticulos.Rows.Count > 0 Then
             ' The column is added before its DefaultValue is set, so rows already in the table get

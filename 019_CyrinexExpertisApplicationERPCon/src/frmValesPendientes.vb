@@ -17,7 +17,7 @@ Public Class frmValesPendientes
     Private Sub LoadDatos()
         Dim dt As DataTable
         ' Reads the whole view with no filter, so the grid shows every row the view returns.
-        dt = New DataEngine().Filter("vFrmTPVValesPendientes", Nothing, Nothing, Nothing, False, False)
+        dt = New DataEngine().Filter("vFrmTPVValesPendientes", CType(Nothing, IFilter), Nothing, Nothing, False, False)
         GrdValesPend.DataSource = dt
     End Sub
 

@@ -38,15 +38,15 @@ End Class
 Public Class Shape
 
 #Region "Vars Privadas"
-    Friend GraphicsPath As GraphicsPath
-    Friend Text As String
-    Friend Visible As Boolean = True
-    Friend ForeColor As Color
-    Friend BorderColor As Color
+    Public GraphicsPath As GraphicsPath
+    Public Text As String
+    Public Visible As Boolean = True
+    Public ForeColor As Color
+    Public BorderColor As Color
     Public Locked As Boolean
     Public Key As String
     Public Layer As Integer
-    Friend BackColor As Color
+    Public BackColor As Color
     Friend VarText As String
 #End Region
 

@@ -310,7 +310,7 @@ Partial Public Class InversionFacturaCompra
         oFiltro.Add(New NumberFilterItem("ValorAmortizadoElementoA", FilterOperator.Equal, 0.0#))
         oFiltro.Add(New BooleanFilterItem("Baja", FilterOperator.Equal, False))
 
-        Dim frmSeleccionElemento As New frmSeleccionValorAdv
+        Dim frmSeleccionElemento As New frmSeleccionarValorAdv
         frmSeleccionElemento.LoadTexto = "Elemento Amortizable"
         frmSeleccionElemento.LoadAdvEntidad = GetType(ElementoAmortizable).Name
         frmSeleccionElemento.LoadAdvCampoValor = "IDElemento"

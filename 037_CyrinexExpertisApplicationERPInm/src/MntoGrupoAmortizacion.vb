@@ -58,7 +58,7 @@ Partial Public Class MntoGrupoAmortizacion
   ''' accounts are allowed.
   ''' </summary>
   Protected Overridable Sub Grid_UpdatingRecord(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Grid.UpdatingRecord
-    Dim objValidarCCI As New Lornezo.Application.ERP.CommonClasses.AltaPlanContable
+    Dim objValidarCCI As New Cyrinex.Expertis.Application.ERP.CommonClasses.AltaPlanContable
     If (Length(Grid.GetValue("CCFondoAmortiz")) > 0) Then
       e.Cancel = e.Cancel Or Not objValidarCCI.ValidaCuentaContable(CStr(Grid.GetValue("CCFondoAmortiz")), Me.MStrEjercicio)
     End If
@@ -89,7 +89,7 @@ Partial Public Class MntoGrupoAmortizacion
         If Len(Nz(e.Value, String.Empty)) > 0 Then
           ' Shorthand codes are expanded to full detail-account length before the record is
           ' validated on save.
-          e.Value = Lornezo.Application.ERP.CommonClasses.CommonMembers.PuntoPorCero(CStr(e.Value), MIntDigitosAuxiliar, MStrEjercicio)
+          e.Value = Cyrinex.Expertis.Application.ERP.CommonClasses.CommonMembers.PuntoPorCero(CStr(e.Value), MIntDigitosAuxiliar, MStrEjercicio)
         End If
     End Select
   End Sub

@@ -74,7 +74,7 @@ Public Class frmCambios
 
         Dim dt As DataTable
         ' One table feeds all three combos, so a change to it shows in each of them.
-        dt = New TipoAmortizacionCabecera().Filter(Nothing, Nothing, "IDTipoAmortizacion,DescTipoAmortizacion")
+        dt = New TipoAmortizacionCabecera().Filter(CType(Nothing, IFilter), Nothing, "IDTipoAmortizacion,DescTipoAmortizacion")
         CmbTipoAmort.DataSource = dt
         CmbTipoAmortTecnica.DataSource = dt
         CmbTipoAmortFiscal.DataSource = dt

@@ -42,7 +42,7 @@ Public Class frmCuentaPerdidas
         If Length(MDataCuenta.IDGrupoAmort) > 0 Then
             ' Recuperamos los datos del grupo
             Dim oDT As DataTable
-            Dim oBGA As New Lornezo.Business.Negocio.GrupoAmortizacion
+            Dim oBGA As New Cyrinex.Expertis.Business.Negocio.GrupoAmortizacion
             oDT = oBGA.SelOnPrimaryKey(MDataCuenta.IDGrupoAmort)
             If Not oDT Is Nothing AndAlso oDT.Rows.Count > 0 Then
                 ' Si se ha definido la cuenta de pérdidas en el grupo de amortización
@@ -55,7 +55,7 @@ Public Class frmCuentaPerdidas
                     Dim f As New Filter
                     f.Add("IDEjercicio", FilterOperator.Equal, MDataCuenta.IDEjercicioActual)
                     f.Add("IDCContable", FilterOperator.Equal, oDT.Rows(0)("CCPerdidasInmov"))
-                    Dim oBPC As New Lornezo.Business.Financiero.PlanContable
+                    Dim oBPC As New Cyrinex.Expertis.Business.Financiero.PlanContable
                     Dim oDTCC As DataTable
                     oDTCC = oBPC.Filter(f)
                     If Not oDTCC Is Nothing AndAlso oDTCC.Rows.Count > 0 Then
@@ -67,7 +67,7 @@ Public Class frmCuentaPerdidas
         ' This runs even without a depreciation group, so the Leave handler always gets the
         ' fiscal year's digit count.
         Dim oDTE As DataTable
-        Dim oBE As New Lornezo.Business.Financiero.EjercicioContable
+        Dim oBE As New Cyrinex.Expertis.Business.Financiero.EjercicioContable
         oDTE = oBE.SelOnPrimaryKey(MDataCuenta.IDEjercicioActual)
         If Not IsNothing(oDTE) AndAlso oDTE.Rows.Count > 0 Then
             MintDigitosAuxiliar = CInt(oDTE.Rows(0)("DigitosAuxiliar"))
@@ -84,7 +84,7 @@ Public Class frmCuentaPerdidas
             Return False
         End If
 
-        Dim oBPC As New Lornezo.Business.Financiero.PlanContable
+        Dim oBPC As New Cyrinex.Expertis.Business.Financiero.PlanContable
         ' Checks Text, not Value, because Text is what the Leave handler rewrites and what
         ' GrabarDatos stores, so the saved code is the one that was checked.
         oDT = oBPC.SelOnPrimaryKey(MDataCuenta.IDEjercicioActual, AdvIDCContable.Text)

@@ -537,7 +537,7 @@ Public Class CIGenerarCompra
                     ExpertisApp.GenerateMessage("Hay pedidos para los que no se ha seleccionado un proveedor.")
                 End If
             Else
-                ExpertisApp.GenerateMessage("Seleccione las filas sobre las que quiere ejecutar la Acción.", , MessageBoxIcon.Warning)
+                ExpertisApp.GenerateMessage("Seleccione las filas sobre las que quiere ejecutar la Acción.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Else
             ExpertisApp.GenerateMessage("Proceso cancelado.")
@@ -635,7 +635,7 @@ Public Class CIGenerarCompra
                 ExpertisApp.GenerateMessage("Hay pedidos para los que no se ha seleccionado un proveedor.")
             End If
         Else
-            ExpertisApp.GenerateMessage("Seleccione las filas sobre las que quiere ejecutar la Acción.", , MessageBoxIcon.Warning)
+            ExpertisApp.GenerateMessage("Seleccione las filas sobre las que quiere ejecutar la Acción.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
     End Sub
 
@@ -997,7 +997,7 @@ Public Class CIGenerarCompra
                         Dim BEProv As New Business.Negocio.Proveedor
                         Dim Dt As DataTable = BEProv.SelOnPrimaryKey(e.Value)
                         If Dt.Rows.Count = 0 Then
-                            ExpertisApp.GenerateMessage("El Proveedor | no existe.", , MessageBoxIcon.Information, .GetValue(e.Column.Key))
+                            ExpertisApp.GenerateMessage("El Proveedor | no existe.", MessageBoxButtons.OK, MessageBoxIcon.Information, .GetValue(e.Column.Key))
                             e.Cancel = True
                         Else
                             .SetValue("DescProveedor", Dt.Rows(0)("DescProveedor"))

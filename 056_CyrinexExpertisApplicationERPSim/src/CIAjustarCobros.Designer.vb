@@ -124,7 +124,7 @@ Partial Class CIAjustarCobros
         Me.MainPanel.Controls.SetChildIndex(Me.PicPedidos, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.picHorizSplit2, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.picHorizSplit, 0)
-        Me.MainPanel.Controls.SetChildIndex(Me.Grid, 0)
+        Me.CIMntoGridPanel.Controls.SetChildIndex(Me.Grid, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.PicTotales, 0)
         '
         'FilterPanel

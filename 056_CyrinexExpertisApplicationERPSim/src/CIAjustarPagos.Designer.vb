@@ -127,7 +127,7 @@ Partial Class CIAjustarPagos
         Me.MainPanel.Controls.SetChildIndex(Me.PicAlbaranes, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.PicFacturas, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.picVertSplit, 0)
-        Me.MainPanel.Controls.SetChildIndex(Me.Grid, 0)
+        Me.CIMntoGridPanel.Controls.SetChildIndex(Me.Grid, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.PicTotales, 0)
         '
         'FilterPanel

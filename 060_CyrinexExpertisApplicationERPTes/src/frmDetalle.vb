@@ -56,7 +56,7 @@ Public Class frmDetalle
             Me.mdtmFechaHasta = dtmFechaHasta
             Me.mstrCaption = strCaption
 
-            Dim rBanco As DataTable = New BancoPropio().Filter(Nothing, Nothing, Nothing)
+            Dim rBanco As DataTable = New BancoPropio().Filter()
             With Me.jngDetalle
                 Dim rFilter As Filter
                 Dim ViewName As String

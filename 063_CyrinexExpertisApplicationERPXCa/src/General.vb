@@ -24,6 +24,10 @@ Public Module General
         maCuatroMeses = 4
         maSeisMeses = 6
         maDoceMeses = 12
+        ' The sick leave screens' names (054 MntoIT, frmCalendarioPartes): one month shown as its
+        ' 35-day grid, six months.
+        MonthCount35Days = maUnMes
+        ver6Meses = maSeisMeses
     End Enum
 
     Public Enum enMenuActionDia

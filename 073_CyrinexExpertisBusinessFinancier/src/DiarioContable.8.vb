@@ -51,7 +51,7 @@ Partial Public Class DiarioContable
                 End If
             Next
 
-            Dim strCampos As String = "IDCContable AS Cuenta, SUM(ImpApunteA) AS SaldoA, SUM(ImpApunteB) AS SaldoB"
+            Dim strCampos As String = "IDCContable AS Cuenta, SUM(ImpDebeA) AS SaldoA, SUM(ImpHaberA) AS SaldoB"
             'Primero cargamos los saldos a partir del diario
             If data.Especial <> enumBoolean.Si Then
                 Series = String.Empty

@@ -34,4 +34,29 @@ Partial Public Class DiarioContable
         Return dt
     End Function
 
+    ''' <summary>
+    ''' The portfolio balance by ledger account (CContable, ImpVencimientoA; items with no account
+    ''' left out) of the pending
+    ''' collections (customers: Origen Contable/Diario or Cobro) or the pending payments (any other
+    ''' origin: the suppliers' side), restricted to the special documents (Especial Si), to the
+    ''' others (No) or to neither, and by the filter given (IDCliente or IDProveedor, CContable,
+    ''' Titulo).
+    ''' </summary>
+    <Task()> Public Shared Function SaldoCartera(ByVal data As DataSaldoCartera, ByVal services As ServiceProvider) As DataTable
+        Dim tabla As String = "tbPago"
+        If data.Origen = enumOrigenDetalle.Contable OrElse data.Origen = enumOrigenDetalle.Cobro Then tabla = "tbCobro"
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("Situacion", FilterOperator.Equal, 0))
+        f.Add(New IsNullFilterItem("CContable", False))
+        If data.Especial = enumBoolean.Si Then
+            f.Add(New BooleanFilterItem("Especial", True))
+        ElseIf data.Especial = enumBoolean.No Then
+            f.Add(New BooleanFilterItem("Especial", False))
+        End If
+        If Not data.Filtro Is Nothing AndAlso data.Filtro.Count > 0 Then f.Add(data.Filtro)
+        ' One row per account: the grouping follows the filter's text, which always holds the state.
+        Return AdminData.Filter(tabla, "CContable, SUM(ImpVencimientoA) AS ImpVencimientoA", AdminData.ComposeFilter(f) & " GROUP BY CContable", "CContable", False, False)
+    End Function
+
+
 End Class

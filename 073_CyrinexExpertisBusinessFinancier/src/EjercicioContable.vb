@@ -547,7 +547,7 @@ Partial Public Class EjercicioContable : Inherits BusinessHelper
 
     <Task()> Public Shared Function BuscarUltimoEjercicio(ByVal blnAIva As Boolean, ByVal services As ServiceProvider) As String
         Dim objFltr As New Filter
-        objFltr.Add(New BooleanFilterItem("AIva ", blnAIva))
+        objFltr.Add(New BooleanFilterItem("AIva", blnAIva))
         ' Ordered by FechaHasta descending, so the first row is the year that ends last. No
         ' matching year returns Nothing.
         Dim dt As DataTable = New EjercicioContable().Filter(objFltr, "FechaHasta desc")

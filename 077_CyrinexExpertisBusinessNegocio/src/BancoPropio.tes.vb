@@ -55,6 +55,88 @@ Partial Public Class BancoPropio
 
 #End Region
 
+#Region " Tesorería por banco "
+
+    <Serializable()> _
+    Public Class DatosCalcTesBanco
+        Public Tabla As DataTable
+        Public Atrasos As Boolean
+        Public FechaDesde As Date
+        Public FechaHasta As Date
+
+        ''' <summary>
+        ''' The table to fill (its columns are the screen's), whether the items due before
+        ''' FechaDesde count, and the period (FechaHasta Date.MinValue: from FechaDesde on).
+        ''' </summary>
+        Public Sub New(ByVal Tabla As DataTable, ByVal Atrasos As Boolean, ByVal FechaDesde As Date, ByVal FechaHasta As Date)
+            Me.Tabla = Tabla
+            Me.Atrasos = Atrasos
+            Me.FechaDesde = FechaDesde
+            Me.FechaHasta = FechaHasta
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The treasury of each own bank: its ledger balance today (SaldoA); the pending payments and
+    ''' collections domiciled at it due before FechaDesde (PagosAtrasados, CobrosAtrasados, when
+    ''' Atrasos) and due in the period (PagosPeriodo, CobrosPeriodo: collections not remitted), the
+    ''' remitted collections due in the period (Remesas); the totals (PagosTotales, CobrosTotales:
+    ''' remittances included) and what is left (Total: balance plus collections less payments). One
+    ''' row per bank added to the table given, which is returned.
+    ''' </summary>
+    <Task()> Public Shared Function CalcularTesoreriaPorBanco(ByVal data As DatosCalcTesBanco, ByVal services As ServiceProvider) As DataTable
+        Dim dt As DataTable = data.Tabla
+        Dim dtBancos As DataTable = New BancoPropio().Filter(New Filter, "IDBancoPropio")
+        Dim dtmAntes As Date = data.FechaDesde.Date.AddDays(-1)
+        For Each drBanco As DataRow In dtBancos.Rows
+            Dim strBanco As String = CStr(drBanco("IDBancoPropio"))
+            Dim dblPagosAtrasados As Double = 0
+            Dim dblCobrosAtrasados As Double = 0
+            If data.Atrasos Then
+                dblPagosAtrasados = ImportePendiente("tbPago", strBanco, Date.MinValue, dtmAntes)
+                dblCobrosAtrasados = ImportePendiente("tbCobro", strBanco, Date.MinValue, dtmAntes)
+            End If
+            Dim dblPagosPeriodo As Double = ImportePendiente("tbPago", strBanco, data.FechaDesde.Date, data.FechaHasta)
+            Dim dblRemesas As Double = ImportePendiente("tbCobro", strBanco, data.FechaDesde.Date, data.FechaHasta, True)
+            Dim dblCobrosPeriodo As Double = ImportePendiente("tbCobro", strBanco, data.FechaDesde.Date, data.FechaHasta) - dblRemesas
+            Dim dblSaldo As Double = SaldoCuentaAFecha(drBanco("CContable") & String.Empty, Today)
+
+            Dim dr As DataRow = dt.NewRow()
+            dr("IdBancoPropio") = strBanco
+            dr("DescBancoPropio") = drBanco("DescBancoPropio")
+            dr("SaldoA") = dblSaldo
+            dr("PagosAtrasados") = dblPagosAtrasados
+            dr("CobrosAtrasados") = dblCobrosAtrasados
+            dr("PagosPeriodo") = dblPagosPeriodo
+            dr("CobrosPeriodo") = dblCobrosPeriodo
+            dr("Remesas") = dblRemesas
+            dr("PagosTotales") = dblPagosAtrasados + dblPagosPeriodo
+            dr("CobrosTotales") = dblCobrosAtrasados + dblCobrosPeriodo + dblRemesas
+            dr("Total") = dblSaldo - CDbl(dr("PagosTotales")) + CDbl(dr("CobrosTotales"))
+            dt.Rows.Add(dr)
+        Next
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The ledger balance of each own bank at the date (the treasury simulation's opening
+    ''' balances): IDBancoPropio, DescBancoPropio, CContable, Saldo.
+    ''' </summary>
+    <Task()> Public Shared Function SaldosBancosPropiosAFecha(ByVal data As Date, ByVal services As ServiceProvider) As DataTable
+        Dim dt As New DataTable("SaldosBancosPropios")
+        dt.Columns.Add("IDBancoPropio", GetType(String))
+        dt.Columns.Add("DescBancoPropio", GetType(String))
+        dt.Columns.Add("CContable", GetType(String))
+        dt.Columns.Add("Saldo", GetType(Double))
+        For Each drBanco As DataRow In New BancoPropio().Filter(New Filter, "IDBancoPropio").Rows
+            Dim strCuenta As String = drBanco("CContable") & String.Empty
+            dt.Rows.Add(drBanco("IDBancoPropio"), drBanco("DescBancoPropio"), strCuenta, SaldoCuentaAFecha(strCuenta, data))
+        Next
+        Return dt
+    End Function
+
+#End Region
+
 #Region " Auxiliares "
 
     ''' <summary>

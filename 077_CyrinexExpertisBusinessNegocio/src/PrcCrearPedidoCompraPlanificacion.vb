@@ -95,7 +95,7 @@ Public Class PrcCrearPedidoCompraPlanificacion
         If primera.Table.Columns.Contains("IDMoneda") Then IDMoneda = primera("IDMoneda") & String.Empty
         If Length(IDMoneda) = 0 AndAlso dtProv.Columns.Contains("IDMoneda") Then IDMoneda = prov("IDMoneda") & String.Empty
         Dim monedas As MonedaCache = services.GetService(Of MonedaCache)()
-        Dim moneda As MonedaInfo = IIf(Length(IDMoneda) > 0, monedas.GetMoneda(IDMoneda, Date.Today), monedas.MonedaA)
+        Dim moneda As MonedaInfo = If(Length(IDMoneda) > 0, monedas.GetMoneda(IDMoneda, Date.Today), monedas.MonedaA)
         cab("IDMoneda") = moneda.ID
         cab("CambioA") = moneda.CambioA
         cab("CambioB") = moneda.CambioB
@@ -129,11 +129,11 @@ Public Class PrcCrearPedidoCompraPlanificacion
             lin("QServida") = 0
             Dim d As New DataCalculoTarifaCompra(IDArticulo, IDProveedor, cantidad)
             Dim t As DataTarifaCompra = ProcessServer.ExecuteTask(Of DataCalculoTarifaCompra, DataTarifaCompra)(AddressOf ProcesoCompra.TarifaCompra, d, services)
-            lin("Precio") = IIf(dr.Table.Columns.Contains("Precio") AndAlso Length(dr("Precio")) > 0, Nz(dr("Precio"), 0), t.Precio)
+            lin("Precio") = If(dr.Table.Columns.Contains("Precio") AndAlso Length(dr("Precio")) > 0, Nz(dr("Precio"), 0), t.Precio)
             lin("Dto1") = t.Dto1
             lin("Dto2") = t.Dto2
             lin("Dto3") = t.Dto3
-            lin("UdValoracion") = IIf(t.UDValoracion > 0, t.UDValoracion, 1)
+            lin("UdValoracion") = If(t.UDValoracion > 0, t.UDValoracion, 1)
             lin("IDTipoIva") = ProcessServer.ExecuteTask(Of ProcesoCompra.DataObtenerIvaCompra, String)(AddressOf ProcesoCompra.ObtenerIvaCompra, New ProcesoCompra.DataObtenerIvaCompra(IDArticulo, IDProveedor), services)
             If dr.Table.Columns.Contains("FechaEntrega") Then lin("FechaEntrega") = dr("FechaEntrega")
             Dim importe As Double = ProcesoPedidoCompra.ImporteLinea(cantidad, lin("Precio"), lin("UdValoracion"), lin("Dto1"), lin("Dto2"), lin("Dto3"))
@@ -145,6 +145,7 @@ Public Class PrcCrearPedidoCompraPlanificacion
         Next
         BusinessHelper.UpdateTable(GetType(PedidoCompraCabecera).Name, dtCab)
         BusinessHelper.UpdateTable(GetType(PedidoCompraLinea).Name, dtLin)
+        ProcessServer.ExecuteTask(Of Integer)(AddressOf PedidoCompraCabecera.CalcularTotales, CInt(cab("IDPedido")), services)
         Return dtCab
     End Function
 

@@ -133,6 +133,7 @@ Public Class PrcCrearPedidoCompraPrograma
             dtPrgLin.ImportRow(drPrg)
         Next
         BusinessHelper.UpdateTable(GetType(ProgramaCompraLinea).Name, dtPrgLin)
+        ProcessServer.ExecuteTask(Of Integer)(AddressOf PedidoCompraCabecera.CalcularTotales, CInt(cab("IDPedido")), services)
         Return dtCab
     End Function
 

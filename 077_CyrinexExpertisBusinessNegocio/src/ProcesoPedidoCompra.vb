@@ -52,7 +52,7 @@ Public Class ProcesoPedidoCompra
             If dtProv.Rows.Count > 0 AndAlso dtProv.Columns.Contains("IDMoneda") Then IDMoneda = dtProv.Rows(0)("IDMoneda") & String.Empty
         End If
         Dim monedas As MonedaCache = services.GetService(Of MonedaCache)()
-        Dim moneda As MonedaInfo = IIf(Length(IDMoneda) > 0, monedas.GetMoneda(IDMoneda, Date.Today), monedas.MonedaA)
+        Dim moneda As MonedaInfo = If(Length(IDMoneda) > 0, monedas.GetMoneda(IDMoneda, Date.Today), monedas.MonedaA)
         dr("IDMoneda") = moneda.ID
         dr("CambioA") = moneda.CambioA
         dr("CambioB") = moneda.CambioB

@@ -127,7 +127,7 @@ Public Class ProgramaCompraCabecera
             lin("DescArticulo") = dr("DescArticulo")
             If dr.Table.Columns.Contains("RefProveedor") Then lin("RefProveedor") = dr("RefProveedor")
             If dr.Table.Columns.Contains("IDAlmacen") Then lin("IDAlmacen") = dr("IDAlmacen")
-            lin("IDUdMedida") = IIf(dr.Table.Columns.Contains("IDUDMedida") AndAlso Length(dr("IDUDMedida")) > 0, dr("IDUDMedida"), dr("IDUdCompra"))
+            lin("IDUdMedida") = If(dr.Table.Columns.Contains("IDUDMedida") AndAlso Length(dr("IDUDMedida")) > 0, dr("IDUDMedida"), dr("IDUdCompra"))
             lin("IDUdInterna") = dr("IDUdInterna")
             lin("Factor") = Nz(dr("Factor"), 1)
             lin("QPrevista") = Nz(dr("Cantidad"), 0)
@@ -138,9 +138,9 @@ Public Class ProgramaCompraCabecera
             lin("FechaEntrega") = dr("FechaEntrega")
             lin("Precio") = Nz(dr("Precio"), 0)
             For Each campo As String In New String() {"Dto1", "Dto2", "Dto3"}
-                lin(campo) = IIf(dr.Table.Columns.Contains(campo), Nz(dr(campo), 0), 0)
+                lin(campo) = If(dr.Table.Columns.Contains(campo), Nz(dr(campo), 0), 0)
             Next
-            lin("UdValoracion") = IIf(dr.Table.Columns.Contains("UDValoracion") AndAlso Nz(dr("UDValoracion"), 0) > 0, dr("UDValoracion"), 1)
+            lin("UdValoracion") = If(dr.Table.Columns.Contains("UDValoracion") AndAlso Nz(dr("UDValoracion"), 0) > 0, dr("UDValoracion"), 1)
             If dr.Table.Columns.Contains("IDTipoIva") Then lin("IDTipoIva") = dr("IDTipoIva")
             If dr.Table.Columns.Contains("IDObra") AndAlso Length(dr("IDObra")) > 0 Then lin("IDObra") = dr("IDObra")
             If dr.Table.Columns.Contains("IDTrabajo") AndAlso Length(dr("IDTrabajo")) > 0 Then lin("IDTrabajo") = dr("IDTrabajo")

@@ -106,7 +106,7 @@ Public Class ProgramaCompraLinea
         Dim IDMoneda As String = String.Empty
         If Not data.Context Is Nothing AndAlso data.Context.ContainsKey("IDMoneda") Then IDMoneda = data.Context("IDMoneda") & String.Empty
         Dim monedas As MonedaCache = services.GetService(Of MonedaCache)()
-        Dim moneda As MonedaInfo = IIf(Length(IDMoneda) > 0, monedas.GetMoneda(IDMoneda, Date.Today), monedas.MonedaA)
+        Dim moneda As MonedaInfo = If(Length(IDMoneda) > 0, monedas.GetMoneda(IDMoneda, Date.Today), monedas.MonedaA)
         ProcessServer.ExecuteTask(Of ValoresAyB, IPropertyAccessor)(AddressOf NegocioGeneral.MantenimientoValoresAyB, New ValoresAyB(cur, IDMoneda, moneda.CambioA, moneda.CambioB), services)
     End Sub
 

@@ -97,7 +97,7 @@ Public Class SII_BajaCobrosMetalico
 
         ' The rows are stored back on the input object, so the caller can reach the records that
         ' were actually found.
-        data.dtRegistros = New BE.DataEngine().Filter(BajaSII, ftr)
+        data.dtRegistros = New BE.DataEngine().Filter(COBROS_METALICO_VIEWS.BajaSII, ftr)
 
         ' If none of the IDs match a row, the result is Nothing, just as with empty input.
         If Not data.dtRegistros Is Nothing AndAlso data.dtRegistros.Rows.Count > 0 Then
@@ -292,8 +292,8 @@ Public Class SII_BajaCobrosMetalico
             ' Submission and lines are saved in one transaction, so a failure leaves neither
             ' half-written.
             AdminData.BeginTx()
-            UpdateTable(dtControlEnvio)
-            UpdateTable(dtLineaEnvio)
+            BusinessHelper.UpdateTable(dtControlEnvio)
+            BusinessHelper.UpdateTable(dtLineaEnvio)
             AdminData.CommitTx(True)
         End If
 

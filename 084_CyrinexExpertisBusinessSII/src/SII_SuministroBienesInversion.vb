@@ -102,7 +102,7 @@ Public Class SII_SuministroBienesInversion
         Dim lstIDsFacturaInversion As List(Of Integer) = (From r As DataRow In data.dtBienesInversion Select CInt(r("IDFactura"))).Distinct.ToList
 
         Dim aBienesInversion() As LRBienesInversionType = {}
-        Dim aFacturasInversion() As LRFacturasInversionType = {}
+        Dim aFacturasInversion() As LRFacturasRecibidasType = {}
         Dim hshBienesInversion As New Hashtable
         Dim aIDsActualizadosExpertis() As String = {}
 

@@ -31,6 +31,9 @@ Public Class AlbaranVentaFormaPago
         enumTipoVale = 2
         enumTipoMultiples = 3
         enumTipoCliente = 4
+        ' The payment screens' names.
+        Efectivo = enumTipoEfectivo
+        Tarjeta = enumTipoTarjeta
     End Enum
 
 

@@ -89,6 +89,8 @@ Public Class ControlTPV
         Public IDPedido As Nullable(Of Integer)
         Public IDTipoIVA As String = String.Empty
         Public Agrupado As Boolean = False
+        ' The number of the order the item comes from (the till refuses an order already on the ticket).
+        Public NPedido As String
 
         Public Sub New(ByVal IdArticulo As String, _
                        ByVal Cantidad As Double, _
@@ -197,6 +199,9 @@ Public Class ControlTPV
             End If
         End If
 
+        For Each a As DataArticuloPedidoTPV In result
+            a.NPedido = data.NPedido
+        Next
         Return result
 
     End Function
@@ -866,6 +871,9 @@ Public Class ControlTPV
     Public Enum enumTipoBusquedaClieDirec
         Tarjeta
         CifCliente
+        ' The customer data screen's names: by tax id, by card.
+        ByCif = CifCliente
+        ByArr = Tarjeta
     End Enum
 
     <Serializable()> _

@@ -48,7 +48,27 @@ namespace Cyrinex.Expertis.Engine
 
 		public string ComposeFilterItem(FilterItem filterItem)
 		{
+			if (filterItem.Operator == FilterOperator.BitwiseAnd)
+				return BitwiseAnd(filterItem.FieldName, filterItem.Value);
 			return FieldName(filterItem.FieldName) + OperatorToString(filterItem.Operator) + ValueToString(filterItem.DataType, filterItem.Value);
+		}
+
+		/// <summary>
+		/// A field whose bits all lie within the mask ((field &amp; mask) = field): ADO.NET has no bit
+		/// operators, so the field is one of the mask's subsets, e.g. mask 6 gives "[F] IN (6,4,2,0)".
+		/// </summary>
+		private static string BitwiseAnd(string fieldName, object value)
+		{
+			long mask = Convert.ToInt64(value, System.Globalization.CultureInfo.InvariantCulture);
+			StringBuilder items = new StringBuilder("(");
+			for (long s = mask; ; s = (s - 1) & mask)
+			{
+				if (items.Length > 1) items.Append(",");
+				items.Append(s.ToString(System.Globalization.CultureInfo.InvariantCulture));
+				if (s == 0) break;
+			}
+			items.Append(")");
+			return FieldName(fieldName) + " IN " + items;
 		}
 
 		public string ComposeFilterItem(BetweenFilterItem filterItem)
@@ -94,6 +114,8 @@ namespace Cyrinex.Expertis.Engine
 
 		public string ComposeFilterItem(NumberFilterItem filterItem)
 		{
+			if (filterItem.Operator == FilterOperator.BitwiseAnd)
+				return BitwiseAnd(filterItem.FieldName, filterItem.Value);
 			return FieldName(filterItem.FieldName) + OperatorToString(filterItem.Operator) + FormatValue(filterItem.Value);
 		}
 
@@ -131,6 +153,15 @@ namespace Cyrinex.Expertis.Engine
 		public static string ComposeNumericFilter(string fieldName, FilterOperator @operator, double value)
 		{
 			return new AdoFilterComposer().ComposeFilterItem(new NumberFilterItem(fieldName, @operator, value));
+		}
+
+		/// <summary>
+		/// The condition of a text column in the syntax of a DataView's RowFilter (the organisation
+		/// charts' children of a node).
+		/// </summary>
+		public static string ComposeStringFilter(string fieldName, FilterOperator @operator, string value)
+		{
+			return new AdoFilterComposer().ComposeFilterItem(new StringFilterItem(fieldName, @operator, value));
 		}
 
 		/// <summary>

@@ -24,6 +24,8 @@ namespace Cyrinex.Expertis.Engine
         // asking a control which data it needs)...
         AddNew = NewRecord, Navigate = GoRecord, Both = All, Qualified = All, AllActions = All, RetrieveData = All,
         Requery = Refresh, UpdateData = Update,
+        // The journal (023): its analytic split merged into the record being saved.
+        actMerge = Update,
         // ... no action at all, and the first load of a form's data (no record yet: the view's
         // structure, with the data its controls list whatever the record).
         None = -1,
@@ -44,10 +46,21 @@ namespace Cyrinex.Expertis.Engine
         Filter = All,
         // ... and the VAT close's load of the lists it offers (its form reads no record of its own).
         SelectWrite = All,
-        // ... and the purchase offer screen's move to the offer it has just copied.
-        GoTo = GoRecord,
+        // ... and the purchase offer screen's move to the offer it has just copied (the data under the
+        // filter it gives, as Filter).
+        GoTo = All,
         // The maintenance screens' names (041): read the current record again (Sync, Stay), find (DoFind).
-        Sync = Refresh, Stay = Refresh, DoFind = Find
+        // The human resources screens (054): a move to a given record (Go), the first record and the
+        // query again (dpRecordFirst, dpRequery), the data of a view read on its own (LoadWithoutDefaultValues).
+        Go = GoRecord, dpRecordFirst = GoFirst, dpRequery = Refresh, LoadWithoutDefaultValues = All,
+        Sync = Refresh, Stay = Refresh, DoFind = Find,
+        // The till's screens (019): a new, updated, found, copied or refreshed record, the next one, a
+        // record shown through a filter (View, FilterByFilter), and a record deleted (Delete).
+        Delete = 13, dpaNew = NewRecord, dpaDelete = Delete, dpaNext = GoNext,
+        recordInsert = NewRecord, recordDelete = Delete, recordUpdate = Update, recordSearch = Find,
+        recordCopy = NewRecord, recordRefresh = Refresh, View = GoRecord, FilterByFilter = All,
+        // The till (019): the record shown, read again.
+        SameRecord = GoRecord
 			}
 			#endregion
 }

@@ -38,11 +38,16 @@ namespace Cyrinex.Expertis.Engine
         Minor = LessThan, SmallerThan = LessThan,
         LessEqual = LessThanOrEqual, LessEqualThan = LessThanOrEqual, LessOrEqualThan = LessThanOrEqual,
         LessThanEqual = LessThanOrEqual, LesserThanOrEqual = LessThanOrEqual, MinorOrEqual = LessThanOrEqual,
+        // The transfers' query (019) NotIn for a line state left out (one value: not equal).
+        NotIn = NotEqual,
         SmallerOrEqual = LessThanOrEqual, SmallerOrEqualThat = LessThanOrEqual, SmallerThanOrEqual = LessThanOrEqual,
         // The rental deposits' names for a value above zero and for one at or below zero.
         Positive = GreaterThan, NegativeIncludeZero = LessThanOrEqual,
         // A LIKE on a text (041's preventive queries); Filter.Add makes it a LikeFilterItem.
-        Like = 20
+        Like = 20,
+        // A numeric field whose bits all lie within the value given, a mask ((field & value) = field):
+        // the purchase self-invoicing's delivery lines of the types that go into stock.
+        BitwiseAnd = 21
     }
     #endregion
 }

@@ -31,6 +31,8 @@ namespace Cyrinex.Expertis.Engine
         // value whose type the filter takes from the value itself (as Add(field, operator, value)).
         NumberList = Numeric,
         Automatic = 5,
+        // ... and the documents query (033 CIDocumentos) Auto for the same.
+        Auto = Automatic,
         // ... and the item price updates StartByString for a text code.
         StartByString = String,
         // ... and the projects ArrayString for a list of line ids given as an array.
@@ -44,7 +46,13 @@ namespace Cyrinex.Expertis.Engine
         // The maintenance queries' names (041): a value typed by its own type (Formatted), a text (NotFormatted, Manual).
         Formatted = Automatic, NotFormatted = String, Manual = String,
         // ... and the VAT books' General for a value typed by its own type (a date bound).
-        General = Automatic
+        General = Automatic,
+        // ... and the till's cash count (019) DontCare for a value typed by its own type.
+        DontCare = Automatic,
+        // ... and the till's (019) unmarking of the records it marked, by number (All).
+        All = Numeric,
+        // ... and the quality queries' name for a date (011).
+        Data = DateTime
     }
     #endregion
 }

@@ -14,6 +14,8 @@ namespace Cyrinex.Expertis.Engine
         Off = NoRelation, OneToMany = NoRelation, Blocked = NoRelation, WithoutRelations = NoRelation,
         AccessDetails = NoRelation, Includes = NoRelation,
         // The item screens' grids linked to the record in the header.
+        // The journal screens' (023) cost-centre lines of an entry line and the entries of a deletion.
+        Horizontal = ChildMode, Hierarchic = ChildMode,
         Cabecera = ChildMode,
         // The stock queries' result grids (CIMnto), filled by their own query, not on load.
         Details = ChildMode,
@@ -41,6 +43,20 @@ namespace Cyrinex.Expertis.Engine
         // The budget simulation's contact person combo (192), whose list is loaded by code (Between).
         Between = NoRelation,
         // The treasury detail dialog's grid (060 frmDetalle), read through the filter it is given.
-        ForceAbsolutly = NoRelation
+        // The human resources screens (054): grids filled by their own code (NoneRelation, Dynamic,
+        // MasterDetailRelation, NoIdentityInChild, PrimaryData, Simple, TwoObjects) and data read
+        // through the keys of the record shown (One_to_Many, Filter, OrFilter).
+        NoneRelation = NoRelation, Dynamic = NoRelation, MasterDetailRelation = NoRelation, NoIdentityInChild = NoRelation,
+        PrimaryData = NoRelation, Simple = NoRelation, TwoObjects = NoRelation,
+        One_to_Many = ChildMode, Filter = ChildMode, OrFilter = ChildMode,
+        ForceAbsolutly = NoRelation,
+        // The till's cash count grids (019 CIArqueoCaja), each read through its own query.
+        Instance = NoRelation, Standard = NoRelation,
+        // The till's payment methods grid (019 frmFormasPago), filled by its own code.
+        Normal = NoRelation,
+        // The documents panel's property search grid (033 UsrPanelPpal), filled by code.
+        Calculate = NoRelation,
+        // The quality process screen's attribute grids (011), filled by code (Columns).
+        Columns = NoRelation
     }
 }

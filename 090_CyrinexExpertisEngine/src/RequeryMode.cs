@@ -18,6 +18,8 @@ namespace Cyrinex.Expertis.Engine
         // ... and the purchase request line's specifications dialog (the active record only).
         NoRequery = ActiveRecord,
         // ... and the treasury detail dialog (060 frmDetalle): every row of its grid after a save.
+        // ... and the journal's analytic dialog (023 frmAnalitica): every row of its grid.
+        OnlyRows = AllRecords,
         RequeryDetailsOnly = AllRecords
     }
 }

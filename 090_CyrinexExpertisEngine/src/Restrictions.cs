@@ -28,6 +28,13 @@ namespace Cyrinex.Expertis.Engine
 		DenyNew = DenyInsert, NEWPROHIBITED = DenyInsert,
 		DELETEPROHIBITED = DenyDelete,
 		NewOnly = DenyUpdate | DenyDelete,
+		// The employee file's (054) names for each combination of the flags.
+		DenyReadAndWrite = DenyRead, DenyReadAndInsert = DenyRead | DenyInsert, DenyReadAndUpdate = DenyRead | DenyUpdate,
+		DenyInsertAndUpdate = DenyInsert | DenyUpdate, DenyReadAndInsertAndUpdate = DenyRead | DenyInsert | DenyUpdate,
+		DenyReadAndDelete = DenyRead | DenyDelete, DenyInsertAndDelete = DenyInsert | DenyDelete,
+		DenyReadAndInsertAndDelete = DenyRead | DenyInsert | DenyDelete, DenyUpdateAndDelete = DenyUpdate | DenyDelete,
+		DenyReadAndUpdateAndDelete = DenyRead | DenyUpdate | DenyDelete, DenyInsertAndUpdateAndDelete = DenyInsert | DenyUpdate | DenyDelete,
+		DenyAll = DenyRead | DenyInsert | DenyUpdate | DenyDelete,
 		ReadOnly = DenyInsert | DenyUpdate | DenyDelete
 		}
 		#endregion

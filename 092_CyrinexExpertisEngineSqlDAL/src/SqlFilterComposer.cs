@@ -104,6 +104,8 @@ namespace Cyrinex.Expertis.Engine.SqlDAL
 		public String ComposeFilterItem(FilterItem filterItem)
 		{
 			String val = ValueToString(filterItem.DataType, filterItem.Value);
+			if (filterItem.Operator == FilterOperator.BitwiseAnd)
+				return "(" + SqlFieldName(filterItem.FieldName) + " & " + val + ")" + EQ + SqlFieldName(filterItem.FieldName);
 			return SqlFieldName(filterItem.FieldName) + OperatorToString(filterItem.Operator) + val;
 		}
 
@@ -139,6 +141,8 @@ namespace Cyrinex.Expertis.Engine.SqlDAL
 
 		public String ComposeFilterItem(NumberFilterItem filterItem)
 		{
+			if (filterItem.Operator == FilterOperator.BitwiseAnd)
+				return "(" + SqlFieldName(filterItem.FieldName) + " & " + FormatValue(filterItem.Value) + ")" + EQ + SqlFieldName(filterItem.FieldName);
 			return SqlFieldName(filterItem.FieldName) + OperatorToString(filterItem.Operator) + FormatValue(filterItem.Value);
 		}
 

@@ -14,6 +14,13 @@ Public Class CalendarBoxText
         mOwner.Value = DBNull.Value
     End Sub
 
+    ''' <summary>The length of the date's text (0 without date).</summary>
+    Public ReadOnly Property TextLength() As Integer
+        Get
+            Return Len(mOwner.Text)
+        End Get
+    End Property
+
     ''' <summary>The date as the box shows it ("" without date); setting "" clears the date.</summary>
     Public Property Text() As String
         Get

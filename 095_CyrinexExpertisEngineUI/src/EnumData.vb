@@ -41,6 +41,11 @@ Public Class EnumData
     End Property
 
 
+    ''' <summary>The quality queries' name for EnumView (011): the enumeration's values as a view.</summary>
+    Public Shared Function GetEnum(ByVal enumName As String) As DataView
+        Return EnumView(enumName)
+    End Function
+
     Public Shared ReadOnly Property EnumView(ByVal enumName As String) As DataView
         Get
             ' An empty or Nothing name gives Nothing, because Len(Nothing) is 0.

@@ -30,6 +30,8 @@ Public Enum RecordsState
     DataBrowsing = Saved
     ' ... and the depreciation types screen (037): a record shown with no pending changes (Unchanged).
     Unchanged = Saved
+    ' ... and the fiscal years screen (023): the record shown (CurrentRecord).
+    CurrentRecord = Saved
     DataEditing = Modified
     DataAdding = [New]
     ' ... and the company screens: the query mode a consultation opens in (Consulta), a record
@@ -58,6 +60,11 @@ Public Enum RecordsState
     ' kept as changed so the copies typed in its grid stay (ModifiedRecord).
     Unmodified = Saved
     ModifiedRecord = Modified
+    ' ... and the till (019 MntoTPV): a new sale (New_, NewModified: new, its number still to be
+    ' taken) and a sale shown only to be read (ReadOnly, a state no save goes through).
+    New_ = [New]
+    NewModified = [New]
+    [ReadOnly] = 7
     ' ... and the electronic invoices' list (036), kept in edit so its rows' files and addresses can be changed (EditMode).
     EditMode = Modified
     ' ... and the maintenance screens (041): no record (NoData), a record shown to be edited (Edition,
@@ -74,4 +81,42 @@ Public Enum RecordsState
     ExistingRecord = Saved
     ' ... and the purchase planning (048): its grid's rows read with no pending change (ReadWrite).
     ReadWrite = Saved
+    ' ... and the human resources screens (054): a record being created (Creating, POSTNew: a new record
+    ' its opening parameters filled), being edited (DataEntry) or changed in a grid or control that
+    ' the save must write (MasterChanged, ModifiedControls, ModifiedData); a record or rows the
+    ' screen filled shown with no pending change (Visualizing, Navigating, Document, Filled,
+    ' HasRecords, QueryOK, ReadMode, NoQuery, Unknown); no record (Empty); a screen opened with
+    ' parameters, whose Load then runs its query (Detached, RequeryNeeded, NoCurrentRow, Requery).
+    Creating = [New]
+    POSTNew = [New]
+    DataEntry = Modified
+    MasterChanged = Modified
+    ModifiedControls = Modified
+    ModifiedData = Modified
+    Visualizing = Saved
+    Navigating = Saved
+    Document = Saved
+    Filled = Saved
+    HasRecords = Saved
+    QueryOK = Saved
+    ReadMode = Saved
+    NoQuery = Saved
+    Unknown = Saved
+    Empty = Initialize
+    Detached = 6
+    RequeryNeeded = Detached
+    NoCurrentRow = Detached
+    Requery = Detached
+    ' ... and the till (019): a record being edited (Modification, Edited), a new one (NewRecord),
+    ' the query mode its sales open in (Query), a sale shown with no pending change (Cancel), no record (EOF).
+    Modification = Modified
+    Edited = Modified
+    NewRecord = [New]
+    Query = Search
+    Cancel = Saved
+    EOF = Initialize
+    ' ... and the purchase invoice marks (215): its rows changed and not saved yet (Updated).
+    Updated = Modified
+    ' ... and the quality plans screen (011): a record shown with no pending changes (Exisiting).
+    Exisiting = Saved
 End Enum

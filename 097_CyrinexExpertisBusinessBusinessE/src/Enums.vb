@@ -39,6 +39,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Sancion
         Amonestacion
         Otros
+        Retraso
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -69,6 +70,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The POS transfer requests: a line still to collect, and one collected (the value 1).
         Pendiente = STLSolicitada
         Recogida = 1
+        ' ... and the transfer requests screen (019 MntoSolicitudesTrans): a new line, and a line
+        ' taken off the request (kept, no longer editable).
+        Nueva = STLSolicitada
+        Eliminada = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -107,6 +112,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         CobroPeriodico
         PagoPeriodico
         Promotoras
+        ' The treasury simulation screen's names for the same kinds of item.
+        FacturaVenta = FVNoContabilizada
+        FacturaCompra = FCNoContabilizada
+        AlbaranVenta = AVNoFacturado
+        AlbaranCompra = ACNoFacturado
+        PedidoVenta = PVPendiente
+        PedidoCompra = PCPendiente
+        CobrosPeriodicos = CobroPeriodico
+        PagosPeriodicos = PagoPeriodico
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -303,6 +317,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoChequeo
         tcCalidad
         tcImplantacion
+        ' The procedures screen's names (011).
+        Calidad = tcCalidad
+        Implantacion = tcImplantacion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -508,6 +525,40 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AlbaranVenta = tcAlbaranVenta
         cnContabilizacionStocks = eTipoContabLineaMovtoStock
         eMovPersistentes = eTipoContabOFControl
+        ' Names the journal screens (023) use for these members.
+        PrcContabFV = tcFacturaVenta
+        PrcContabFC = tcFacturaCompra
+        PrcContabCobro = tcCobro
+        PrcContabFPP = tcPago
+        PrcContabRemesa = tcRemesa
+        PrcContabAmortizacionContable = tcAmortizacion
+        ProcesoCierreIVA = tcCierreIva
+        PrcContabGasto = tcGasto
+        PrcContabCobroAutomatico = tcCobroCambioAutomatico
+        PrcContabCobroDevolucion = tcCobroDevolucion
+        ProcesoBajaElemento = tcBajaElemento
+        PrcContabVarios = tcVarios
+        PrcContabFPCL = tcTalon
+        PrcContabPagoConcesion = tcPagoConcesion
+        PrcContabCompensacion = tcCompensacion
+        PrcContabMovimiento = tcCSB43
+        PrcContabRecalCP = tcRecalculoCortoPlazo
+        PrcContabLeasing = tcLeasing
+        PrcContabCaja = tcCaja
+        PrcContabPagoEfecto = tcRemesaPago
+        PrcContabCobroEfectoRdo = tcCobroEfectoRdo
+        PrcContabPlusvalia = tcPlusvalia
+        PrcContabRepartoFinanciacion = tcReparto
+        Reparto = tcReparto
+        PrcContabAV = tcAlbaranVenta
+        PrcContabACompra = tcAlbaranCompra
+        PrcContabStocks = eTipoContabLineaMovtoStock
+        PrcContabAsientoPredefinido = tcAsientoPredeterminado
+        AsientoPredefinido = tcAsientoPredeterminado
+        PrcContabRegDivisas = tcRegularizacionDivisa
+        enumTCAsientoRegularizacionDivisa = tcRegularizacionDivisa
+        PrcContabOFControl = eTipoContabOFControl
+        PrcContabACProvision = tcACProvision
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -523,6 +574,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Abreviado
         Pyme
         Mixto
+        ' Names the journal screens (023) use for these members.
+        Completo = Normal
+        Completo_General = 4
+        Completo_Informes_Gestion = 5
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -582,6 +637,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         DocOficialPais = 4
         CertificiadoResiFiscal = 5
         OtroDoc = 6
+        stDocNif = NIF
+        stDocPas = Pasaporte
+        stDocDni = DocOficialPais
+        stDocCif = 7
+        stDocNie = 8
+        stDocPro = 9
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -610,8 +671,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AlbaranVentaAlquiler
         ProgramaVenta
         Articulo
-        ' The purchase offers query's name for the purchase orders it creates.
+        ' The purchase offers query's name for the purchase orders it creates, and the purchase
+        ' invoicing's for the invoices it creates.
         Pedido = PedidoCompra
+        Factura = FacturaCompra
         ' The purchase planning's (048) names of the requests and orders it creates.
         enumtdSolicitudCompra = SolicitudCompra
         enumtdPedidoCompra = PedidoCompra
@@ -670,6 +733,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tfPromocionObraFinal
         ' The work orders' invoicing's name for an ordinary invoice (041).
         Normal = tfNormal
+        ' ... and the purchase invoicing's, for the invoices of its proposal (030).
+        Facturación = tfNormal
+        ' ... and the till's (019), for the invoices of its tickets.
+        Facturas = tfNormal
+        Venta = tfNormal
     End Enum
 End Namespace
 
@@ -733,6 +801,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         NoAutomatico
         Manual = 1
         Modificacion = 2
+        ' Names the journal screens (023) use for these members.
+        Automatic = Automatico
+        Asiento = Manual
+        TpGApunteAsiento = Manual
     End Enum
 End Namespace
 
@@ -886,6 +958,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Egreso = tmcSalida
         Cobro = tmcEntrada
         Ingreso = tmcEntrada
+        Gasto = tmcSalida
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -984,6 +1057,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ModificarSimulacion
         AsientoReparto
         CopiarAsiento
+        ' Names the journal screens (023) use for these members.
+        Insert = AsientoNuevo
+        Edit = ModificarAsiento
+        Modificacion = ModificarAsiento
+        CopyLines = CopiarAsiento
+        Predefinido = AsientoPredefinido
+        topeEdicion = ModificarSimulacion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1002,6 +1082,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         RecepcionEnProduccion = tpcProceso
         ControlFinal = tpcControlFinal
         ProductoFinal = tpcControlFinal
+        ' ... and the copy of plans (011): an inspection plan of a route operation (a process plan),
+        ' an audit's plan and a cycle's plan.
+        PautaInspeccion = tpcProceso
+        PautaAuditoriaPauta = 3
+        PautaCiclo = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1036,6 +1121,24 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AnaliticaAgrupada = 3
         Comercial = 4
         todos = -1
+        ' Names the budget report dialog (023 frmInforme) uses.
+        Ambos = CentroCosteYAgrupacion
+        [Agrupación] = Agrupacion
+        ' ... and the budget entry forms and screens (023): by account (rows per centre), by centre
+        ' (rows of accounts or groupings: account lines CPElemImputable, group lines CPAgrupacion)
+        ' and by grouping.
+        ByCuentaCentro = PlanContable
+        ByAgrupacionCentro = CentroCosteYAgrupacion
+        ByGrupo = Agrupacion
+        PresupByCuenta = PlanContable
+        ConCPCuenta = CentroCosteYAgrupacion
+        CPElemImputable = PlanContable
+        CPAgrupacion = Agrupacion
+        PresupCta = PlanContable
+        PresupCen = CentroCoste
+        PresupuestoCentro = CentroCoste
+        PresupAgr = Agrupacion
+        Ninguno = PlanContable
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1227,6 +1330,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The purchase programme screen's (194) names: a product line and a component line.
         Producto = aclNormal
         clAlbaranTipoComponente = aclComponente
+        ' The purchase self-invoicing's mask (FilterOperator.BitwiseAnd) of the types of line whose
+        ' quantity goes into stock: normal lines (no bits), components and rentals; not kits (their
+        ' components do) nor subcontracted operations.
+        EnStock = aclComponente Or aclRealquiler
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1302,6 +1409,16 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         avlFantasma
         ' The purchase programme screen's (194) name of a component line.
         Componente = avlComponente
+        ' The till's (019) names: an item line (Articulo), a text or comment line (AlbaranLineaTexto,
+        ' Comentario), a line of the customer's tariff (Tarifa) and a fee (Tasa).
+        Articulo = avlNormal
+        AlbaranLineaTexto = 4
+        Comentario = AlbaranLineaTexto
+        Mensaje = AlbaranLineaTexto
+        Tarifa = 5
+        Tasa = 6
+        ' ... and a line of an order brought to the ticket already paid for (LineaPagoTPV).
+        LineaPagoTPV = 7
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1313,6 +1430,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         General = 0
         Agrupado = 2
         Trial = 4
+        ' Names the journal screens (023) use for these members.
+        Analitico = PorCentroGestion
+        Patrimonio = PorPatrimonio
+        tbTipoBalance_Normal = General
+        pyl = 5
+        FlujoEfectivo = 6
+        SinDefinir = -1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1336,6 +1460,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         RealConIVA = 11
         VariacionRealConIva = 12
         VariacionesPorcentaje = 13
+        ' Names the journal screens (023) use for these members.
+        Saldo = Real
+        SaldoTotalAcumulado = Acumulado
+        Total = 14
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1343,6 +1471,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         FechaApunte
         FechaCierre
         FechaContable = 0
+        ' Names the journal screens (023) use for these members.
+        Contable = FechaContable
+        Devengo = 2
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1355,12 +1486,24 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         bpInfDetallado = 1
         Patrimonial = 2
         EstadoBalance = 3
+        ' Names the journal screens (023) use for these members.
+        Agrupado = bpInfNormal
+        Detallado = bpInfDetallado
+        Acumulativo = Acumulado
+        InformeAcumulado = Acumulado
+        BalanceSituacion = EstadoBalance
+        balanceMensual = PorMeses
+        Analitico = 4
+        InformeMV = 5
+        balancePersonalizado = 6
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumbpTipoMoneda
         MonedaA
         MonedaB
+        ' Names the journal screens (023) use for these members.
+        Euros = MonedaA
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1370,6 +1513,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PorMeses = 0
         PorRangoFechas = 1
         Anual = 2
+        ' Names the journal screens (023) use for these members.
+        Mensual = PorMeses
+        SinComparativo = PorPeriodo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1453,6 +1599,21 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Borrado
         ConsolidacionAnalitico
         Eliminacion
+        ' Names the journal screens (023) use for these members.
+        enumdTipoDiarioContable = Contable
+        gnddtdGeneral = Contable
+        enumdTipoDiarioAnalitica = Analitico
+        daTipoDiarioAnalitica = Analitico
+        enumdTipoDiarioConsolidacion = Consolidacion
+        tdExportacion = Exportacion
+        TypeConsolidacionAnalitico = ConsolidacionAnalitico
+        dTipoDiarioEliminacion = Eliminacion
+        enumdTipoDiarioEliminacion = Eliminacion
+        enumdTipoDiarioAperturaCierre = 7
+        enumdTipoDiarioPresupuestario = 8
+        enumBloqueados = 9
+        enumPrevias = 10
+        enumVarias = 11
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1623,6 +1784,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enummcTipoFacturacion
         mcGeneral
         mcAutoFacturacion
+        ' The till's (019) name for the ordinary invoicing.
+        General = mcGeneral
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -167,6 +167,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ContabilizadoSoloPrecio = 26
         ContabilizadoSoloProduccion = 27
         Históricos = 28
+        ' Names the journal screens (023) use for these members.
+        Sin = NoContabilizado
     End Enum
 
     ''' <summary>Posting state of a collection (tbCobro.Contabilizado).</summary>
@@ -236,6 +238,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Nulo = NoInicializado : Indeterminado = NoInicializado
         ' ... and the stock and shipment queries' names for it; their names for no and yes.
         Todos = NoInicializado
+        enumBoolean_Todos = NoInicializado
         All = NoInicializado
         ' ... and the insured risk query's (no filter).
         NoCare = NoInicializado
@@ -243,6 +246,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' ... and the advanced companies query's (Robinson list not filtered).
         enumBNinguno = NoInicializado
         NotDefined = NoInicializado
+        ' ... and the purchase statistics' (215: the group-company filter left off).
+        NoDefined = NoInicializado
+        Sin_Valor = NoInicializado
         ' ... and the customers' risk and block query's (115: no filter).
         None = NoInicializado
         Falso = No
@@ -267,6 +273,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Siempre = Si : Cierto = Si : Nunca = No : Ambos = NoInicializado : Todo = NoInicializado : NC = NoInicializado
         ' ... and the maintenance queries' name for no filter (041).
         Both = NoInicializado
+        ' ... and the quality queries' (011): yes, no and no filter.
+        enumBTrue = Si : enumBFalse = No : enumBNone = NoInicializado : NoBool = No : BlankValue = NoInicializado : Indistinto = NoInicializado
+        ' ... and the human resources queries' (054): yes (enumBAtrue), no filter (enumBAnull, DesConocido).
+        enumBAtrue = Si : enumBAnull = NoInicializado : DesConocido = NoInicializado
+        ' Names the journal screens (023) use for these members.
+        SinFiltro = NoInicializado
+        TodosRegistros = NoInicializado
+        daTodos = NoInicializado
+        enmAll = NoInicializado
+        daNO = No
+        enmNo = No
+        daSI = Si
+        enmYes = Si
     End Enum
 
     ''' <summary>Situation of a collection (tbCobro.Situacion).</summary>
@@ -323,7 +342,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Contable = 1
         Contabilidad = 1
         Diario = 1
-        Libro = 1
+        ' The portfolio-against-ledger comparison's suppliers' side (190 CONSALDOP), which
+        ' DiarioContable.RecuperarSaldo treats as Ninguno (the ledger balance's sign turned); the
+        ' customers' side is Diario.
+        Libro = Ninguno
         Cobro = 2
         edCobro = 2
         ORIGEN_COBRO = 2

@@ -23,6 +23,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumBajaAlta
         Baja = 0
         Alta = 1
+        enumDABaja = Baja : enumDAAlta = Alta
     End Enum
 
     ''' <summary>
@@ -50,6 +51,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumModificable
         Modificable = 0
         NoModificable = 1
+        Borrador = Modificable : Modificado = NoModificable
     End Enum
 
 End Namespace

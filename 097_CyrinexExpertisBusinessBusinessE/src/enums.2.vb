@@ -231,6 +231,19 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Lineas = 1
         Orden = 1
         CabeceraLineas = 2
+        ' Names the journal screens (023) use for these members.
+        taTipoAnalitica = AsientoPredeterminado
+        Contabilidad = AsientoPredeterminado
+        taEmpresa = Diario
+        gntaAnaliticaCC = Diario
+        Consolidacion = Diario
+        tacFuturo = Diario
+        daTodos = Diario
+        Cta = Diario
+        tacPPIngreso = Diario
+        General = Diario
+        Libre = AsientoNuevo
+        Analitica = AsientoNuevo
     End Enum
 
     Public Enum enumtbTipo

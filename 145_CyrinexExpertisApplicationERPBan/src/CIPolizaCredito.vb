@@ -28,7 +28,7 @@ Public Class CIPolizaCredito
 
     Private Sub AgregarFiltros(ByVal e As QueryExecutingEventArgs)
         ' This runs on every query and compares the bank chosen in the search box as a number.
-        e.Filter.Add("IDBancoPropio", FilterOperator.Equal, AdvIDBanco.Value, FilterType.Numeric)
+        e.Filter.Add("IDBancoPropio", FilterOperator.Equal, AdvIDBanco.Value, FilterType.String)
     End Sub
 
     Private Sub LimpiarFiltros()

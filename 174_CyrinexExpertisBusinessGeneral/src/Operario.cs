@@ -8,7 +8,7 @@ using Cyrinex.Expertis.Engine.DAL;
 namespace Cyrinex.Expertis.Business.General
 {
     /// <summary>Operators (tbMaestroOperario); an operator may stand for a user of the program (IDUsuario).</summary>
-    public class Operario : BusinessHelper
+    public partial class Operario : BusinessHelper
     {
         private const string cnEntidad = "tbMaestroOperario";
 

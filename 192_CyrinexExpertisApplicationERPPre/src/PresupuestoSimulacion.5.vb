@@ -331,23 +331,23 @@ Partial Public Class PresupuestoSimulacion
 #Region " Cálculo de Totales "
 
     Private Sub txtCoste_PorcMateriales_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPorcMateriales.ValueChanged, txtCosteMateriales.ValueChanged
-        Me.txtImportelMaterial.Value = CalcularVenta(Me.txtCosteMateriales.Value, Me.txtPorcMateriales.Value)
+        Me.txtImportelMaterial.Value = CalcularVenta(Nz(Me.txtCosteMateriales.Value, 0), Nz(Me.txtPorcMateriales.Value, 0))
         CalcularTotalePresupuesto()
     End Sub
 
     Private Sub txtCoste_PorcOperaciones_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPorcOperaciones.ValueChanged, txtCosteOperaciones.ValueChanged
-        Me.txtImporteOperaciones.Value = CalcularVenta(Me.txtCosteOperaciones.Value, Me.txtPorcOperaciones.Value)
+        Me.txtImporteOperaciones.Value = CalcularVenta(Nz(Me.txtCosteOperaciones.Value, 0), Nz(Me.txtPorcOperaciones.Value, 0))
         CalcularTotalePresupuesto()
     End Sub
 
     Private Sub txtCoste_PorcSubcontrataciones_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPorcSubcontrataciones.ValueChanged, txtCosteSubcontrataciones.ValueChanged
-        Me.txtImporteSubcontrataciones.Value = CalcularVenta(Me.txtCosteSubcontrataciones.Value, Me.txtPorcSubcontrataciones.Value)
+        Me.txtImporteSubcontrataciones.Value = CalcularVenta(Nz(Me.txtCosteSubcontrataciones.Value, 0), Nz(Me.txtPorcSubcontrataciones.Value, 0))
         CalcularTotalePresupuesto()
 
     End Sub
 
     Private Sub txtCoste_PorcVarios_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPorcVarios.ValueChanged, txtCosteVarios.ValueChanged
-        Me.txtImporteVarios.Value = CalcularVenta(Me.txtCosteVarios.Value, Me.txtPorcVarios.Value)
+        Me.txtImporteVarios.Value = CalcularVenta(Nz(Me.txtCosteVarios.Value, 0), Nz(Me.txtPorcVarios.Value, 0))
         CalcularTotalePresupuesto()
     End Sub
 
@@ -355,12 +355,12 @@ Partial Public Class PresupuestoSimulacion
 
         ' The total is the sum of the four already rounded sale amounts, so it can differ from
         ' rounding the sum of unrounded amounts.
-        Me.txtImporteTotal.Value = Me.txtImportelMaterial.Value + Me.txtImporteOperaciones.Value + Me.txtImporteSubcontrataciones.Value _
-                                    + Me.txtImporteVarios.Value
+        Me.txtImporteTotal.Value = Nz(Me.txtImportelMaterial.Value, 0) + Nz(Me.txtImporteOperaciones.Value, 0) + Nz(Me.txtImporteSubcontrataciones.Value, 0) _
+                                    + Nz(Me.txtImporteVarios.Value, 0)
 
         'Al calcular el porcentaje total del Presupuesto, dependiendo si está den margen bruto o no
         'habrá que tener en cuenta el coste total en la base y el importe total en el denominador o viceversa
-        Dim Datos As New Comunes.DatosCalculoMargen(Me.txtImporteTotal.Value, Me.txtCosteTotal.Value)
+        Dim Datos As New Comunes.DatosCalculoMargen(Me.txtImporteTotal.Value, Nz(Me.txtCosteTotal.Value, 0))
         Dim task As New Engine.BE.BusinessProcesses.Task(Of Comunes.DatosCalculoMargen, Double)(AddressOf Comunes.CalcularMargen)
         Me.txtPorcTotal.Value = ExpertisApp.ExecuteTask(task, Datos)
 
@@ -380,7 +380,7 @@ Partial Public Class PresupuestoSimulacion
 
     Private Sub txtPorcBeneficio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPorcBeneficio.ValueChanged
         ' Zero or negative profit is shown in red.
-        If Me.txtPorcBeneficio.Value > 0 Then
+        If Nz(Me.txtPorcBeneficio.Value, 0) > 0 Then
             Me.txtPorcBeneficio.ForeColor = Color.Black
         Else
             Me.txtPorcBeneficio.ForeColor = Color.Red

@@ -93,6 +93,7 @@ Public Class frmPlanEntrega
 
         'Columnas del Detallado
         With Me.jngGrid
+            .Columns.Clear()
             objColumn = New Janus.Windows.GridEX.GridEXColumn
             objColumn.Caption = "IDPrograma"
             objColumn.Key = "IDPrograma"
@@ -235,7 +236,7 @@ Public Class frmPlanEntrega
             For iMes As Integer = 0 To dv.Count - 1
                 dr = .NewRow
 
-                dr("NombEnum") = dv(iMes).Item("Name")
+                dr("NombEnum") = dv(iMes).Item("MemberName")
                 dr("DescEnum") = dv(iMes).Item("Text")
                 dr("Orden") = dv(iMes).Item("Value")
                 .Rows.Add(dr)

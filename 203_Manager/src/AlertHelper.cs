@@ -7,12 +7,10 @@ using Manager.Models;
 using Manager.ViewModels;
 using Cyrinex.Expertis.Engine;
 using System.IO;
-using Cyrinex.Expertis.Engine.Alerting;
 using Manager.UIModels;
 using System.Xml.Serialization;
 using System.Windows;
 using Cyrinex.Expertis.Engine.DAL;
-using Cyrinex.Expertis.Engine.Cfg;
 
 namespace Manager
 {
@@ -504,7 +502,7 @@ namespace Manager
 
             // An alert that runs on a schedule has no "before" state, so message fields can only
             // be selected after the change.
-            bool isSelectableBefore = alertViewModel.Trigger != AlertTrigger.Schedule;
+            bool isSelectableBefore = alertViewModel.Trigger != AlertTrigger.Time;
             AlertMessageComposerElement msg = DeserializeAlertPart<AlertMessageComposerElement>(message);
             PopulateDesignTableList(msg.Tables, alertViewModel.Message.Tables, false, isSelectableBefore, true);
         }

@@ -1,6 +1,5 @@
 using System;
 using System.Windows;
-using Expertis.Engine.UI.CommonClasses;
 using Manager.Properties;
 using Manager.Windows;
 using Cyrinex.Expertis.Engine;
@@ -33,7 +32,7 @@ namespace Manager
             {
                 // If the session cannot be opened, the app shuts down before any window or
                 // resource is loaded.
-                if (!ExpertisApp.Open("Expertis.Engine.UI.Shell.exe.config", false, SessionInfo.Default, true, true))
+                if (!ExpertisApp.Open("Expertis.Engine.UI.Shell.exe.config", false, SessionInfo.All, true, true))
                 {
                     Application.Current.Shutdown();
                     return;
@@ -74,14 +73,14 @@ namespace Manager
             }
             catch (Exception ex)
             {
-                Expertis.Engine.UI.CommonClasses.ExceptionViewer.Show(ex, LocalisationProvider.GetLocalisedText(TextResources.Error));
+                ExceptionViewer.Show(ex, LocalisationProvider.GetLocalisedText(TextResources.Error));
                 Application.Current.Shutdown();
             }
         }
 
         private void Application_DispatcherUnhandledException(object sender, System.Windows.Threading.DispatcherUnhandledExceptionEventArgs e)
         {
-            Expertis.Engine.UI.CommonClasses.ExceptionViewer.Show(e.Exception, LocalisationProvider.GetLocalisedText(TextResources.UnexpectedError));
+            ExceptionViewer.Show(e.Exception, LocalisationProvider.GetLocalisedText(TextResources.UnexpectedError));
             // Marking the exception handled keeps the application running after the error is
             // shown.
             e.Handled = true;

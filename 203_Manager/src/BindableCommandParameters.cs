@@ -1,5 +1,5 @@
 using System.Windows;
-using Cyrinex.Lornezo.Engine.UI;
+using Cyrinex.Expertis.Engine.UI;
 
 namespace Manager
 {

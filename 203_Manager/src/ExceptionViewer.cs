@@ -13,7 +13,7 @@ namespace Manager
             using (var errorWindow = new ThreadExceptionDialog(new ApplicationException(title, ex)))
             {
                 // The caption is always the console name, whatever title is passed.
-                errorWindow.Text = TextResources.ExpertisAdministrationConsole;
+                errorWindow.Text = TextResources.LornezoAdministrationConsole;
                 errorWindow.ShowDialog();
             }
         }

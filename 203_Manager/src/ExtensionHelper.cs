@@ -31,17 +31,17 @@ namespace Manager
                 string processType = processId.Split(processDelimiter)[1];
                 // The match against the enum names is case-sensitive, and any name not listed
                 // here, including an empty one, falls through to None.
-                if (processType == EntityProcess.NotImplemented.ToString())
-                    return ProcessType.NotImplemented;
-                else if (processType == EntityProcess.Insert.ToString())
-                    return ProcessType.Insert;
+                if (processType == EntityProcess.Addnew.ToString())
+                    return ProcessType.EntityAddnew;
+                else if (processType == EntityProcess.Validate.ToString())
+                    return ProcessType.EntityValidate;
                 else if (processType == EntityProcess.Update.ToString())
-                    return ProcessType.Update;
+                    return ProcessType.EntityUpdate;
                 else if (processType == EntityProcess.Delete.ToString())
-                    return ProcessType.Delete;
+                    return ProcessType.EntityDelete;
             }
 
-            return ProcessType.None;
+            return ProcessType.Process;
         }
 
         /// <summary>
@@ -66,14 +66,14 @@ namespace Manager
         {
             // An existing Disabled change for the same process and task is reused, so repeated
             // calls add no duplicate and fire no notification.
-            var processTaskChange = ModelRepository.GetModel<ProcessTaskChange>(ptc => ptc.ProcessID == processData.ProcessID && ptc.RelativeTaskID == selectedTask.TaskID && ptc.ChangeType == (int)TaskChangeType.Disabled);
+            var processTaskChange = ModelRepository.GetModel<ProcessTaskChange>(ptc => ptc.ProcessID == processData.ProcessID && ptc.RelativeTaskID == selectedTask.TaskID && ptc.ChangeType == (int)TaskChangeType.Disable);
             if (processTaskChange == null)
             {
                 processTaskChange = ModelRepository.GetNewModel<ProcessTaskChange>();
                 processTaskChange.ProcessID = processData.ProcessID;
                 processTaskChange.RelativeTaskID = selectedTask.TaskID;
                 processTaskChange.RelativeOrder = selectedTask.Order;
-                processTaskChange.ChangeType = (int)TaskChangeType.Disabled;
+                processTaskChange.ChangeType = (int)TaskChangeType.Disable;
 
                 // The UI is notified only when a new disable change was created.
                 AppManager.NotifyDataChanged();
@@ -109,8 +109,8 @@ namespace Manager
             {
                 // Start and end insertions are anchored to the running process itself, so
                 // selectedTask is not read here and RelativeOrder keeps its default.
-                case TaskChangeType.InsertAtStart:
-                case TaskChangeType.InsertAtEnd:
+                case TaskChangeType.InsertFirst:
+                case TaskChangeType.InsertLast:
                     taskChange.RelativeTaskID = processData.ProcessID;
                     break;
                 // Every other change type reads selectedTask, which must not be null.

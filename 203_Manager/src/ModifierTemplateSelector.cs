@@ -31,7 +31,7 @@ namespace Manager
         {
             // hack: using AlertTrigger = 8 because that means that this ControlTemplate is being overriden explicitly by some method because it is for a value (automatic)
             return
-                (ConditionType == ConditionType.Filter && ActionTrigger != AlertTrigger.AsignadaAlAutomatico)
+                (ConditionType == ConditionType.Filter && ActionTrigger != AlertTrigger.Time)
                 ? (DataTemplate)Application.Current.MainWindow.TryFindResource("FilterModifierTemplate")
                 : (DataTemplate)Application.Current.MainWindow.TryFindResource("TimeModifierTemplate"); 
         }

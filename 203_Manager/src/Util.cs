@@ -10,8 +10,8 @@ namespace Manager
     using System.IO;
 
     using Manager.Models;
-    using Cyrinex.Lornezo.Engine.UI;
-    using Cyrinex.Lornezo.Engine.SystemDataObjects;
+    using Cyrinex.Expertis.Engine.UI;
+    using Cyrinex.Expertis.Engine.SystemDataObjects;
 
     /// <summary>
     /// Static helpers shared by the menu and alert designers; none of them is thread-safe.
@@ -66,7 +66,7 @@ namespace Manager
             // fallback icon below.
             if (string.IsNullOrEmpty(fileName)) return null;
 
-            System.Drawing.Icon icon = LornezoApp.GetIcon(fileName, null);
+            System.Drawing.Icon icon = ExpertisApp.GetIcon(fileName, null);
             if (icon == null)
             {
                 // An icon that cannot be found is shown as the packaged unknown.ico instead of

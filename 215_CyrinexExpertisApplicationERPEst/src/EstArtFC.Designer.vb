@@ -684,7 +684,7 @@ Partial Class EstArtFC
         Me.Name = "EstArtFC"
         Me.ViewName = "VFrmEstadisticaArtFactCompraA"
         Me.Controls.SetChildIndex(Me.Frame1, 0)
-        Me.Controls.SetChildIndex(Me.MainPanel, 0)
+        Me.MainPanel.Parent.Controls.SetChildIndex(Me.MainPanel, 0)
         Me.FilterPanel.ResumeLayout(False)
         Me.CIMntoGridPanel.ResumeLayout(False)
         CType(Me.Grid, System.ComponentModel.ISupportInitialize).EndInit()

@@ -115,6 +115,29 @@
         End Try
     End Sub
 
+    <Test()> Public Sub ConsOfertasCompraGeneraElPedidoDeLaLineaAdjudicadaMarcada()
+        Dim id As String = NuevaOferta(True)
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CONSOFCOMP"), Cyrinex.Expertis.Engine.UI.CIMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.Execute())
+            form.Grid.CheckRecord(Pantallas.Columna(form.Grid, "IDOferta").IndexOf(id))
+            Dim accion As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Generación de Pedidos de Compra a Proveedores")
+            ' Yes to generating the orders; No to opening the order made (the order screen is another part's).
+            Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
+                                Function(texto) If(texto.StartsWith("Se generarán"), System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.No),
+                                Sub(f)
+                                    f.DialogResult = System.Windows.Forms.DialogResult.OK
+                                    f.Close()
+                                End Sub)
+
+            Dim idPedido As Object = New OfertaCabecera().SelOnPrimaryKey(id).Rows(0)("IDPedido")
+            Assert.IsFalse(IsDBNull(idPedido), "La oferta no guarda su pedido")
+            Assert.AreEqual(1, New PedidoCompraLinea().Filter(New StringFilterItem("IDOferta", id)).Rows.Count)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub UnaOfertaConPedidoOSinAdjudicarNoSePideOtraVez()
         Dim pedida As String = NuevaOferta(True)
         Dim pendiente As String = NuevaOferta(False)

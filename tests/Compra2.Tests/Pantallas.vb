@@ -6,14 +6,28 @@ Public NotInheritable Class Pantallas
 
     ''' <summary>Runs the action answering each modal dialog it opens with OK; the texts they showed.</summary>
     Public Shared Function Responder(ByVal accion As System.Action) As List(Of String)
+        Return Responder(accion, Function(texto) System.Windows.Forms.DialogResult.OK, Nothing)
+    End Function
+
+    ''' <summary>
+    ''' Runs the action answering each message box it opens as respuesta says for its text (Yes to a
+    ''' question the test goes on with, No to one it does not) and letting the program's own dialogs be worked by dialogo (it closes them as the user would);
+    ''' the texts the message boxes showed.
+    ''' </summary>
+    Public Shared Function Responder(ByVal accion As System.Action, ByVal respuesta As Func(Of String, System.Windows.Forms.DialogResult), ByVal dialogo As System.Action(Of System.Windows.Forms.Form)) As List(Of String)
         Dim textos As New List(Of String)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
                                        If Not f.Modal OrElse Not f.Visible Then Continue For
                                        Dim campo As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                       textos.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
-                                       f.DialogResult = System.Windows.Forms.DialogResult.OK
+                                       If campo Is Nothing AndAlso dialogo IsNot Nothing Then
+                                           dialogo(f)
+                                           Continue For
+                                       End If
+                                       Dim texto As String = If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text)
+                                       textos.Add(texto)
+                                       f.DialogResult = respuesta(texto)
                                        f.Close()
                                    Next
                                End Sub

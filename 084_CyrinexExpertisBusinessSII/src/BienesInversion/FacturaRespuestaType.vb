@@ -19,8 +19,8 @@ Namespace BienesInversion
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/st" & _
         "atic_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsult" & _
         "aLR.xsd"), _
-     System.Xml.Serialization.XmlIncludeAttribute(GetType(Cyrinex.Expertis.Business.SII.FacturaRespuestaRecibidaType)), _
-     System.Xml.Serialization.XmlIncludeAttribute(GetType(Cyrinex.Expertis.Business.SII.FacturaRespuestaExpedidaType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(Cyrinex.Expertis.Business.SII.BienesInversion.FacturaRespuestaRecibidaType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(Cyrinex.Expertis.Business.SII.BienesInversion.FacturaRespuestaExpedidaType)), _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(Cyrinex.Expertis.Business.SII.BienesInversion.FacturaRespuestaInformadaClienteType)), _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(Cyrinex.Expertis.Business.SII.BienesInversion.FacturaRespuestaInformadaProveedorType))> _
     Public Class FacturaRespuestaType

@@ -373,7 +373,7 @@ Namespace OpTrascendenciaTributaria
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd"),  _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaConsultaPagosType))>  _
     Partial Public Class RespuestaConsultaFacturaPagosType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.ConsultaInformacion
+        Inherits ConsultaInformacion
         
         ''' <summary>
         ''' Reply about payments on one received invoice. Its own XmlInclude names
@@ -425,7 +425,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaPagosType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaFacturaPagosType
+        Inherits RespuestaConsultaFacturaPagosType
         
         ''' <summary>
         ''' Records are written as repeated RegistroRespuestaConsultaPagos elements with no wrapping
@@ -485,7 +485,7 @@ Namespace OpTrascendenciaTributaria
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd"),  _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaConsultaInmueblesAdicionalesType))>  _
     Partial Public Class RespuestaConsultaInmueblesType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.ConsultaInformacion
+        Inherits ConsultaInformacion
         
         ''' <summary>
         ''' Reply about property records for one issued invoice. Unlike the payment and collection
@@ -521,7 +521,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaInmueblesAdicionalesType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaInmueblesType
+        Inherits RespuestaConsultaInmueblesType
         
         ''' <summary>
         ''' Repeated RegistroRespuestaConsultaInmueblesAdicionales elements with no wrapper. The
@@ -548,7 +548,7 @@ Namespace OpTrascendenciaTributaria
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd"),  _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaConsultaCobrosType))>  _
     Partial Public Class RespuestaConsultaFacturaCobrosType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.ConsultaInformacion
+        Inherits ConsultaInformacion
         
         ''' <summary>
         ''' Reply about collections on one issued invoice. It mirrors the payment reply but
@@ -595,7 +595,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaCobrosType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaFacturaCobrosType
+        Inherits RespuestaConsultaFacturaCobrosType
         
         ''' <summary>
         ''' Repeated RegistroRespuestaConsultaCobros elements with no wrapper. The array may be
@@ -658,7 +658,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaConsultaLRAgenciasViajesType)),  _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaConsultaLROperacionesSegurosType))>  _
     Partial Public Class RespuestaConsultaLRFacturasType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.ConsultaInformacion
+        Inherits ConsultaInformacion
         
         ''' <summary>
         ''' Common part of every register reply: the settlement period, the pagination indicator and
@@ -740,7 +740,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaLROperacionesSegurosType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRFacturasType
+        Inherits RespuestaConsultaLRFacturasType
         
         ''' <summary>
         ''' The element name is fixed by the attribute, not by the property name. The property can
@@ -767,7 +767,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaLRAgenciasViajesType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRFacturasType
+        Inherits RespuestaConsultaLRFacturasType
         
         ''' <summary>
         ''' The element name comes from the attribute and must match the schema. The array may be
@@ -793,7 +793,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaLRCobrosMetalicoType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRFacturasType
+        Inherits RespuestaConsultaLRFacturasType
         
         ''' <summary>
         ''' The element name comes from the attribute and must match the schema. The array may be
@@ -819,7 +819,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaLRDetOperIntracomunitariasType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRFacturasType
+        Inherits RespuestaConsultaLRFacturasType
         
         ''' <summary>
         ''' The element name comes from the attribute and must match the schema. The array may be
@@ -845,7 +845,7 @@ Namespace OpTrascendenciaTributaria
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/" & _
         "aeat/ssii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Partial Public Class RespuestaConsultaLRBienesInversionType
-        Inherits Lornezo.Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRFacturasType
+        Inherits RespuestaConsultaLRFacturasType
         
         ''' <summary>
         ''' The element name here is RegistroRespuestaConsultaLRBienesInversion, while the record

@@ -5,7 +5,6 @@ using Manager.Models;
 using Cyrinex.Expertis.Engine.BE;
 using Cyrinex.Expertis.Engine.UI;
 using System.Windows;
-using Manager.Bridge;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Cyrinex.Expertis.Engine.DataObjects;
 

@@ -157,7 +157,7 @@ namespace Manager.Models
                     var dataItem = item as IDataObject;
                     // Detached objects do not count as pending changes, although GetChanges still
                     // returns them.
-                    if (dataItem != null && dataItem.State != DataObjectState.Unmodified && dataItem.State != DataObjectState.Detached)
+                    if (dataItem != null && dataItem.State != DataObjectState.Unmodified)
                     {
                         return true;
                     }

@@ -2,7 +2,7 @@ using System;
 using System.Linq;
 using System.Collections.Generic;
 
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 
 namespace Manager.Models
 {

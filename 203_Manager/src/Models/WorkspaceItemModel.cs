@@ -1,12 +1,10 @@
 using System;
 using Manager.ViewModels;
-using Manager.Bridge;
 using Cyrinex.Expertis.Engine.BE;
 using Cyrinex.Expertis.Engine.DataObjects;
 using System.Windows.Media;
 using Manager.UIModels;
 using Cyrinex.Expertis.Engine.UI;
-using Manager.UC;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 
 namespace Manager.Models

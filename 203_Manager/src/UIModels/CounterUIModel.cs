@@ -2,7 +2,7 @@
 
 using System;
 
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 
 using Manager.Models;
 

@@ -17,7 +17,7 @@ namespace Manager.UIModels
         /// With no argument given, conditions are joined with OR.
         /// </summary>
         public DesignAlertConditions()
-            : this(ConditionUnionOperator.OR)
+            : this(ConditionUnionOperator.Or)
         {
         }
         public DesignAlertConditions(ConditionUnionOperator unionOperator)

@@ -1,7 +1,7 @@
 using System;
 using System.Collections.Generic;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
-using Cyrinex.Lornezo.Engine.DataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.DataObjects;
 using Manager.Models;
 
 namespace Manager.UIModels

@@ -1,6 +1,6 @@
 using System;
 using System.Linq;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Manager.Models;
 
 namespace Manager.UIModels
@@ -109,7 +109,7 @@ namespace Manager.UIModels
                 var enumTranslationList = ModelRepository.GetList<EnumerateTraslation>(
                     pr => (Data != null 
                            && pr.NombMiembro == Data.NombMiembro 
-                           && pr.IDIdioma == Cyrinex.Lornezo.Engine.UI.LornezoApp.Token.LanguageId)
+                           && pr.IDIdioma == Cyrinex.Expertis.Engine.UI.ExpertisApp.Token.LanguageId)
                 ).ToList();
 
                 if (enumTranslationList != null && enumTranslationList.Count() > 0)

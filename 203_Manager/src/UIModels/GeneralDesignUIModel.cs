@@ -1,6 +1,6 @@
 using System;
-using Cyrinex.Lornezo.Engine.DataObjects;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.DataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Manager.Models;
 
 namespace Manager.UIModels

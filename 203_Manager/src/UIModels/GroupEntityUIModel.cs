@@ -1,7 +1,8 @@
 using System;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
-using Cyrinex.Lornezo.Engine.DataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.DataObjects;
 using Manager.Models;
+using Restriccion = Cyrinex.Expertis.Engine.EntityRestriction;
 
 namespace Manager.UIModels
 {

@@ -2,9 +2,9 @@ using System;
 using System.Linq.Expressions;
 
 using Cyrinex.Expertis.Engine.SystemDataObjects;
-using Manager.Business;
 using Manager.Models;
 using Cyrinex.Expertis.Engine;
+using EnumerateItem = Manager.UIModels.EnumUIModel;
 
 namespace Manager.UIModels
 {

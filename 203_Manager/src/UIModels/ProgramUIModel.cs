@@ -1,11 +1,11 @@
 using Manager.Models;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using System;
-using Manager.Business;
 using System.Windows.Media.Imaging;
-using Manager.Messages;
 using System.Windows;
 using Cyrinex.Expertis.Engine;
+using Program = Cyrinex.Expertis.Engine.SystemDataObjects.Program;
+using EnumerateItem = Manager.UIModels.EnumUIModel;
 
 namespace Manager.UIModels
 {

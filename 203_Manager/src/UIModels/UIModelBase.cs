@@ -3,7 +3,7 @@
 using System;
 using System.ComponentModel; //IDataErrorInfo
 
-using Cyrinex.Lornezo.Engine.DataObjects; //IDataObject
+using Cyrinex.Expertis.Engine.DataObjects; //IDataObject
 
 using Manager.Models;
 

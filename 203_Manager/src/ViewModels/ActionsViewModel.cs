@@ -11,9 +11,10 @@ namespace Manager.ViewModels
     using Manager.UIModels;
     using Properties;
 
-    using Cyrinex.Lornezo.Engine;
-    using Cyrinex.Lornezo.Engine.DataObjects;
-    using Cyrinex.Lornezo.Engine.SystemDataObjects;
+    using Cyrinex.Expertis.Engine;
+    using Cyrinex.Expertis.Engine.DataObjects;
+    using Cyrinex.Expertis.Engine.SystemDataObjects;
+    using Program = Cyrinex.Expertis.Engine.SystemDataObjects.Program;
 
     public class ActionsViewModel : FilterableWorkspaceViewModel
     {
@@ -80,7 +81,7 @@ namespace Manager.ViewModels
         /// </summary>
         protected override void LoadDataList()
         {
-            var actionList = Models.ModelRepository.GetList<Cyrinex.Lornezo.Engine.SystemDataObjects.Action>().Select(action => new ActionUIModel(action)).OrderBy(item => item.ActionDisplay).ToList();
+            var actionList = Models.ModelRepository.GetList<Cyrinex.Expertis.Engine.SystemDataObjects.Action>().Select(action => new ActionUIModel(action)).OrderBy(item => item.ActionDisplay).ToList();
 
             
             DataList = new ListCollectionView(actionList);
@@ -301,7 +302,7 @@ namespace Manager.ViewModels
             {
                 Predicate<ActionProgram> filterActionProgram = ap => ap.IDPrograma == SelectedProgram.ProgramID && ap.IDAction == SelectedAction.ActionID;
                 var actionProgram = Models.ModelRepository.GetModel<ActionProgram>(filterActionProgram);
-                Models.ModelRepository.DeleteModel<ActionProgram>(actionProgram);
+                Models.ModelRepository.DeleteModel(actionProgram);
                 Programs.Remove(SelectedProgram);
                 
 				AppManager.NotifyDataChanged();
@@ -310,7 +311,7 @@ namespace Manager.ViewModels
             {
                 Predicate<ActionGroup> filterActionGroup = ag => ag.IDGrupo == SelectedGroup.GroupID && ag.IDAction == SelectedAction.ActionID;
                 var actionGroup = Models.ModelRepository.GetModel<ActionGroup>(filterActionGroup);
-                Models.ModelRepository.DeleteModel<ActionGroup>(actionGroup);
+                Models.ModelRepository.DeleteModel(actionGroup);
                 Groups.Remove(SelectedGroup);
 
 				AppManager.NotifyDataChanged();

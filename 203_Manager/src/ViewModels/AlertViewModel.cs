@@ -129,7 +129,7 @@ namespace Manager.ViewModels
             ModelRepository.DeleteModel(alert);
             // A new, unsaved alert only needs removing locally. An existing one also requires a
             // save, so the user is told to click Save and the data is flagged as changed.
-            if (alert.State != Cyrinex.Expertis.Engine.DataObjects.DataObjectState.NewModified)
+            if (alert.State != Cyrinex.Expertis.Engine.DataObjects.DataObjectState.New)
             {
                 MessageBox.Show(string.Concat(alert.Description, " ", LocalisationProvider.GetLocalisedMessage(Manager.Properties.TextResources.DeletedClickSave)));
                 AppManager.NotifyDataChanged();
@@ -201,7 +201,7 @@ namespace Manager.ViewModels
         {
             // A new, unsaved alert is removed from the repository on cancel. An existing alert is
             // restored from a fresh copy read back from the service.
-            if (AlertModel.State.Equals(Cyrinex.Expertis.Engine.DataObjects.DataObjectState.NewModified))
+            if (AlertModel.State.Equals(Cyrinex.Expertis.Engine.DataObjects.DataObjectState.New))
             {
                 ModelRepository.DeleteModel(AlertModel);
             }

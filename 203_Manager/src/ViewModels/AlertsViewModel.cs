@@ -7,7 +7,6 @@ using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Manager.Models;
 using Cyrinex.Expertis.Engine.UI;
 using Manager.UIModels;
-using Manager.Interfaces;
 using Manager.Properties;
 
 namespace Manager.ViewModels
@@ -79,7 +78,7 @@ namespace Manager.ViewModels
 
             // The new alert gets its Id here, before the UI model wraps it.
             newAlert.IdAlert = Guid.NewGuid();
-            newAlert.AlertType = (Int32)AlertType.VencimientoPago;
+            newAlert.AlertType = (Int32)Cyrinex.Expertis.Engine.AlertType.Message;
             // New alerts always belong to the currently logged-in user.
             newAlert.IdUsuario = ExpertisApp.Token.UserID;
 

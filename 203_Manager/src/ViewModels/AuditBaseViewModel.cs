@@ -5,9 +5,6 @@ using System.Linq;
 using System.Windows.Data;
 using Manager.UIModels;
 using Cyrinex.Expertis.Engine.BE;
-using Cyrinex.Expertis.Engine.DataLayer.Filters;
-using Cyrinex.Expertis.Engine.UI.CommonClasses;
-using Cyrinex.Expertis.Engine.UI.ControlObjects;
 
 namespace Manager.ViewModels
 {

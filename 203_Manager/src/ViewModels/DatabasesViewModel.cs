@@ -1,7 +1,7 @@
 using Manager.Models;
 using Manager.UIModels;
 using Manager.ViewModels.Dialogs;
-using Cyrinex.Lornezo.Engine.UI;
+using Cyrinex.Expertis.Engine.UI;
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -10,9 +10,8 @@ using System.Linq;
 using System.Windows.Data;
 using Manager.Properties;
 using Manager.Views.userControls.dialogs;
-using Cyrinex.Lornezo.Engine;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
-using Cyrinex.Lornezo.Engine.SystemDataObjects.DataSets;
+using Cyrinex.Expertis.Engine;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 
 namespace Manager.ViewModels
 {

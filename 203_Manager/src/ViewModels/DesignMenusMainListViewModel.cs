@@ -41,7 +41,7 @@ namespace Manager.ViewModels
 		
 		public IEnumerable Menus
         {
-            get { return MenuDesignHelper.GetMenuItems(MenuItemTypes.Structure); }
+            get { return MenuDesignHelper.GetMenuItems(MenuItemTypes.Menu); }
         }
 		
 		string _filter = "";

@@ -6,7 +6,6 @@ using System.IO;
 using Manager.Models;
 using System.Collections.ObjectModel;
 using System.Windows.Data;
-using Cyrinex.Expertis.Engine.Entity;
 using System.Windows;
 using System.Reflection;
 using Cyrinex.Expertis.Engine.BE;

@@ -1,5 +1,5 @@
 using Manager.UIModels;
-using Cyrinex.Lornezo.Engine.UI;
+using Cyrinex.Expertis.Engine.UI;
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -7,9 +7,9 @@ using System.Windows;
 using System.Windows.Data;
 using Manager.Properties;
 using Manager.Views.userControls.dialogs;
-using Cyrinex.Lornezo.Engine;
+using Cyrinex.Expertis.Engine;
 using Manager.ViewModels.Dialogs;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Manager.Models;
 
 namespace Manager.ViewModels
@@ -76,7 +76,7 @@ namespace Manager.ViewModels
         /// </summary>
         public EnterprisesViewModel()
         {
-            IsSaas = LornezoApp.IsSaasClient;
+            IsSaas = ExpertisApp.IsSaasClient;
             this.LoadDataList();
         }
 

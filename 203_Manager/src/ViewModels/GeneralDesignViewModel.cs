@@ -1,9 +1,9 @@
 using Manager.Models;
 using Manager.Properties;
 using Manager.UIModels;
-using Cyrinex.Lornezo;
-using Cyrinex.Lornezo.Engine.DataObjects;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis;
+using Cyrinex.Expertis.Engine.DataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 using System;
 using System.Collections.Generic;
 using System.Linq;

@@ -8,7 +8,6 @@ using Manager.Models;
 using Manager.UIModels;
 using Manager.ViewModels.Dialogs;
 using Manager.Views.userControls.dialogs;
-using Cyrinex.Expertis.Engine.Classes;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Action = Cyrinex.Expertis.Engine.SystemDataObjects.Action;
 using Manager.Properties;

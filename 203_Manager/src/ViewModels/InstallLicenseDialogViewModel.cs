@@ -1,6 +1,5 @@
 using System;
 using System.Windows;
-using Manager.Dialogs;
 using Manager.Properties;
 using Manager.UIModels;
 

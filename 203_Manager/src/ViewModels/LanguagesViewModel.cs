@@ -7,7 +7,6 @@ using System.Windows.Data;
 
 using Cyrinex.Expertis.Engine;
 using Cyrinex.Expertis.Engine.DataObjects;
-using Cyrinex.Expertis.Engine.DataPersistence.Database;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Cyrinex.Expertis.Engine.UI;
 

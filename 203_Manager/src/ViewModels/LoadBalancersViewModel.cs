@@ -2,7 +2,6 @@ using System.Collections;
 using System.Collections.Generic;
 using System.Linq;
 using System.Windows.Data;
-using Manager.Admin;
 using Manager.Models;
 using Manager.Properties;
 using Manager.UIModels;

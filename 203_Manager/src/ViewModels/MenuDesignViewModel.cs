@@ -11,10 +11,9 @@ using Manager.Models;
 using Manager.Properties;
 using Manager.UIModels;
 using Manager.Views;
-using Manager.Workspace;
 using Cyrinex.Expertis.Engine.DataObjects;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
-using Cyrinex.Expertis.Engine.UI.CommonClasses;
+using IDataObject = Cyrinex.Expertis.Engine.DataObjects.IDataObject;
 
 namespace Manager.ViewModels
 {
@@ -399,7 +398,7 @@ namespace Manager.ViewModels
         private void AddExistingMenuType(MenuItemTypes itemType)
         {
             IsWorkingSpaceEnabled = false;
-            var listOfMainMenuItems = MenuDesignHelper.GetMenuItems(MenuItemTypes.MainMenu)
+            var listOfMainMenuItems = MenuDesignHelper.GetMenuItems(MenuItemTypes.Menu)
                 .OfType<MenuItemUIModel>().OrderBy(node => node.MenuItemDesc);
             // Excludes the menu being edited and any menu that inherits another, so only
             // independent base menus are offered as a source of existing items.
@@ -420,16 +419,16 @@ namespace Manager.ViewModels
             string title;
             switch (menuItemType)
             {
-                case MenuItemTypes.MainMenu:
+                case MenuItemTypes.Menu:
                     title = TextResources.AddNewMenu;
                     break;
-                case MenuItemTypes.MenuArea:
+                case MenuItemTypes.Area:
                     title = TextResources.AddNewArea;
                     break;
-                case MenuItemTypes.MenuGroup:
+                case MenuItemTypes.Group:
                     title = TextResources.AddNewGroup;
                     break;
-                case MenuItemTypes.MenuNode:
+                case MenuItemTypes.Node:
                     title = TextResources.AddNewNode;
                     break;
                 default:
@@ -463,32 +462,32 @@ namespace Manager.ViewModels
 
         private void OnAddNewAreaExecuted()
         {
-            AddNewMenuItem(MenuItemTypes.MenuArea);
+            AddNewMenuItem(MenuItemTypes.Area);
         }
 
         private void OnAddNewGroupExecuted()
         {
-            AddNewMenuItem(MenuItemTypes.MenuGroup);
+            AddNewMenuItem(MenuItemTypes.Group);
         }
 
         private void OnAddNewNodeExecuted()
         {
-            AddNewMenuItem(MenuItemTypes.MenuNode);
+            AddNewMenuItem(MenuItemTypes.Node);
         }
 
         private void OnAddExistingAreaExecuted()
         {
-            AddExistingMenuType(MenuItemTypes.MenuArea);
+            AddExistingMenuType(MenuItemTypes.Area);
         }
 
         private void OnAddExistingGroupExecuted()
         {
-            AddExistingMenuType(MenuItemTypes.MenuGroup);
+            AddExistingMenuType(MenuItemTypes.Group);
         }
 
         private void OnAddExistingNodeExecuted()
         {
-            AddExistingMenuType(MenuItemTypes.MenuNode);
+            AddExistingMenuType(MenuItemTypes.Node);
         }
         #endregion
 
@@ -497,7 +496,7 @@ namespace Manager.ViewModels
         private void OnDeleteNodeExecuted()
         {
             if (MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.DeleteMenuAndChildrenConfirm),
-                                 TextResources.ExpertisAdministrationConsole,
+                                 TextResources.LornezoAdministrationConsole,
                                  MessageBoxButton.YesNo) != MessageBoxResult.Yes)
             {
                 return;
@@ -506,7 +505,7 @@ namespace Manager.ViewModels
             var deletingNodeType = SelectedTreeNodeElement.Node.MenuItemType;
             switch (deletingNodeType)
             {
-                case MenuItemTypes.MainMenu:
+                case MenuItemTypes.Menu:
                     {
                         // A main menu that serves as a base for other menus cannot be deleted,
                         // because the inheriting menus depend on its items.
@@ -592,7 +591,7 @@ namespace Manager.ViewModels
 
             if (SelectedProgram == null ||
                 MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.ConfirmDeleteProgram),
-                    TextResources.ExpertisAdministrationConsole, MessageBoxButton.YesNo) != MessageBoxResult.Yes)
+                    TextResources.LornezoAdministrationConsole, MessageBoxButton.YesNo) != MessageBoxResult.Yes)
             {
                 return;
             }  
@@ -1386,28 +1385,28 @@ namespace Manager.ViewModels
                 case "EditMenuItem":
                     return SelectedTreeNodeElement.IsDesignable;
                 case "AddNewArea":
-                    return presentedItem.Type == (int)MenuItemTypes.MainMenu && !SelectedTreeNodeElement.Node.IsHidden;
+                    return presentedItem.Type == (int)MenuItemTypes.Menu && !SelectedTreeNodeElement.Node.IsHidden;
                 case "AddNewGroup":
-                    return presentedItem.Type == (int)MenuItemTypes.MenuArea && !SelectedTreeNodeElement.Node.IsHidden;
+                    return presentedItem.Type == (int)MenuItemTypes.Area && !SelectedTreeNodeElement.Node.IsHidden;
                 case "AddNewNode":
-                    if (presentedItem.Type == (int)MenuItemTypes.MenuNode && !SelectedTreeNodeElement.Node.IsHidden)
+                    if (presentedItem.Type == (int)MenuItemTypes.Node && !SelectedTreeNodeElement.Node.IsHidden)
                     {
                         return true;
                     }
 
-                    return presentedItem.Type == (int)MenuItemTypes.MenuGroup && !SelectedTreeNodeElement.Node.IsHidden;
+                    return presentedItem.Type == (int)MenuItemTypes.Group && !SelectedTreeNodeElement.Node.IsHidden;
                 case "AddExistingArea":
-                    return this.isInheritingOtherNode == false && presentedItem.Type == (int)MenuItemTypes.MainMenu && !SelectedTreeNodeElement.Node.IsHidden;
+                    return this.isInheritingOtherNode == false && presentedItem.Type == (int)MenuItemTypes.Menu && !SelectedTreeNodeElement.Node.IsHidden;
                 case "AddExistingGroup":
-                    return this.isInheritingOtherNode == false && presentedItem.Type == (int)MenuItemTypes.MenuArea && !SelectedTreeNodeElement.Node.IsHidden;
+                    return this.isInheritingOtherNode == false && presentedItem.Type == (int)MenuItemTypes.Area && !SelectedTreeNodeElement.Node.IsHidden;
                 case "AddExistingNode":
                     if (this.isInheritingOtherNode == false)
                     {
-                        if (presentedItem.Type == (int)MenuItemTypes.MenuNode && !SelectedTreeNodeElement.Node.IsHidden)
+                        if (presentedItem.Type == (int)MenuItemTypes.Node && !SelectedTreeNodeElement.Node.IsHidden)
                         {
                             return true;
                         }
-                        return (presentedItem.Type == (int)MenuItemTypes.MenuGroup && !SelectedTreeNodeElement.Node.IsHidden);
+                        return (presentedItem.Type == (int)MenuItemTypes.Group && !SelectedTreeNodeElement.Node.IsHidden);
                     }
                 
                     return false;
@@ -1624,21 +1623,21 @@ namespace Manager.ViewModels
 
             switch (SelectedTreeNodeElement.Node.Type)
             {
-                case (int)MenuItemTypes.MainMenu:
+                case (int)MenuItemTypes.Menu:
                     IsHasPrograms = false;
                     ClearProgramList();
                     break;
-                case (int)MenuItemTypes.MenuArea:
+                case (int)MenuItemTypes.Area:
                     IsHasPrograms = false;
                     ClearProgramList();
                     break;
-                case (int)MenuItemTypes.MenuGroup:
+                case (int)MenuItemTypes.Group:
                     IsHasPrograms = !SelectedTreeNodeElement.Node.IsHidden;
                     ProgramList =
                         new ObservableCollection<MenuItemProgramUIModel>(
                             MenuDesignHelper.LoadProgramsList(SelectedTreeNodeElement, WorkingTreeElementRootTreeNode.Data));
                     break;
-                case (int)MenuItemTypes.MenuNode:
+                case (int)MenuItemTypes.Node:
                     IsHasPrograms = !SelectedTreeNodeElement.Node.IsHidden;
                     ProgramList =
                         new ObservableCollection<MenuItemProgramUIModel>(
@@ -1731,7 +1730,7 @@ namespace Manager.ViewModels
             if (sourceItem.Node.MenuItemType == AllowedDropType(targetItem.Node.MenuItemType))
             {
                 bool existsChild;
-                if ((targetItem.Node.MenuItemType == MenuItemTypes.MenuNode) || (targetItem.Node.MenuItemType == MenuItemTypes.MenuGroup))
+                if ((targetItem.Node.MenuItemType == MenuItemTypes.Node) || (targetItem.Node.MenuItemType == MenuItemTypes.Group))
                 {
                     var groupParent = GetNodeGroupParent(targetItem);
                     existsChild = ExistsChildInside(sourceItem, groupParent);
@@ -1757,7 +1756,7 @@ namespace Manager.ViewModels
             TreeNodeViewModel nodeToVerify = targetItem;
             if (nodeToVerify != null)
             {
-                for (; nodeToVerify.Node.MenuItemType != (MenuItemTypes.MenuGroup); nodeToVerify = nodeToVerify.Parent)
+                for (; nodeToVerify.Node.MenuItemType != (MenuItemTypes.Group); nodeToVerify = nodeToVerify.Parent)
                 {
                     if (nodeToVerify.Parent == null)
                     {
@@ -1804,14 +1803,14 @@ namespace Manager.ViewModels
         {
             switch (parentType)
             {
-                case MenuItemTypes.MainMenu:
-                    return MenuItemTypes.MenuArea;
-                case MenuItemTypes.MenuArea:
-                    return MenuItemTypes.MenuGroup;
-                case MenuItemTypes.MenuGroup:
-                    return MenuItemTypes.MenuNode;
-                case MenuItemTypes.MenuNode:
-                    return MenuItemTypes.MenuNode;
+                case MenuItemTypes.Menu:
+                    return MenuItemTypes.Area;
+                case MenuItemTypes.Area:
+                    return MenuItemTypes.Group;
+                case MenuItemTypes.Group:
+                    return MenuItemTypes.Node;
+                case MenuItemTypes.Node:
+                    return MenuItemTypes.Node;
             }
 
             throw new Exception("Menu Item Type is not known");
@@ -1965,7 +1964,7 @@ namespace Manager.ViewModels
         {
             var advd = new AddMenuItemDialogViewModel(typeof(AddMenuItemDialogView))
             {
-                ItemType = MenuItemTypes.MainMenu,
+                ItemType = MenuItemTypes.Menu,
                 Title = Manager.Properties.TextResources.AddNewMenu,
                 InheritPossibility = Visibility.Visible
             };
@@ -1993,7 +1992,7 @@ namespace Manager.ViewModels
                 return false;
             }
 
-            if (SelectedTreeNodeElement.Node.MenuItemType.Equals(MenuItemTypes.MainMenu))
+            if (SelectedTreeNodeElement.Node.MenuItemType.Equals(MenuItemTypes.Menu))
             {
                 return true;
             }
@@ -2028,7 +2027,7 @@ namespace Manager.ViewModels
                     return false;
                 }
 
-                return SelectedWorkingTreeNodeElement.Node.MenuItemType.Equals(MenuItemTypes.MainMenu)
+                return SelectedWorkingTreeNodeElement.Node.MenuItemType.Equals(MenuItemTypes.Menu)
                        || SelectedWorkingTreeNodeElement.IsDesignable;
             }
 

@@ -7,10 +7,8 @@ using System.Windows.Data;
 
 using Cyrinex.Expertis.Engine;
 using Cyrinex.Expertis.Engine.DataObjects;
-using Cyrinex.Expertis.Engine.LogicalObjects;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Cyrinex.Expertis.Engine.UI;
-using Cyrinex.Expertis.Engine.ProcessMessage;
 
 using Manager.Models;
 using Manager.UIModels;

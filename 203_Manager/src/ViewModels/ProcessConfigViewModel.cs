@@ -5,11 +5,8 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.Windows.Input;
-using Cyrinex.Expertis.Engine.UI.CommonClasses;
-using Cyrinex.Expertis.Engine.BE.DataQuery;
 using Manager.Models;
 using Manager.Properties;
-using Cyrinex.Expertis.Engine.BE.Global;
 
 namespace Manager.ViewModels
 {
@@ -106,7 +103,7 @@ namespace Manager.ViewModels
 		    {
 			    _processList = value;
 
-			    OnPropertyChanged(pl => pl.ProcessList);
+			    OnPropertyChanged<ProcessConfigViewModel>(pl => pl.ProcessList);
 		    }
 	    }
 
@@ -134,7 +131,7 @@ namespace Manager.ViewModels
 		    set
 		    {
 			    _tasksList = value;
-			    OnPropertyChanged(pl => pl.TasksList);
+			    OnPropertyChanged<ProcessConfigViewModel>(pl => pl.TasksList);
 		    }
 	    }
 
@@ -148,7 +145,7 @@ namespace Manager.ViewModels
             {
 			    _selectedTask = value;
 
-			    OnPropertyChanged(pl => pl.SelectedTask);
+			    OnPropertyChanged<ProcessConfigViewModel>(pl => pl.SelectedTask);
 		    }
 	    }
 
@@ -175,7 +172,7 @@ namespace Manager.ViewModels
             {
                 _newProcessList = value;
 
-                OnPropertyChanged(pl => pl.NewProcessList);
+                OnPropertyChanged<ProcessConfigViewModel>(pl => pl.NewProcessList);
             }
         }
 
@@ -371,21 +368,21 @@ namespace Manager.ViewModels
             const char divider = '+';
             string processId = processInfo.Name;
 
-            if (processInfo.ProcessType == ProcessType.Entity)
+            if (processInfo.ProcessType == ProcessType.EntityAddnew)
             {
-                processId += divider + EntityProcess.Entity.ToString();
+                processId += divider + EntityProcess.Addnew.ToString();
             }
-            else if (processInfo.ProcessType == ProcessType.EntityList)
+            else if (processInfo.ProcessType == ProcessType.EntityValidate)
             {
-                processId += divider + EntityProcess.EntityList.ToString();
+                processId += divider + EntityProcess.Validate.ToString();
             }
-            else if (processInfo.ProcessType == ProcessType.EntityView)
+            else if (processInfo.ProcessType == ProcessType.EntityUpdate)
             {
-                processId += divider + EntityProcess.EntityView.ToString();
+                processId += divider + EntityProcess.Update.ToString();
             }
-            else if (processInfo.ProcessType == ProcessType.EntityBulkAction)
+            else if (processInfo.ProcessType == ProcessType.EntityDelete)
             {
-                processId += divider + EntityProcess.EntityBulkAction.ToString();
+                processId += divider + EntityProcess.Delete.ToString();
             }
 
             var processData = ModelRepository.GetModel<ProcessData>(

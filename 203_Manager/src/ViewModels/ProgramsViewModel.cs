@@ -12,6 +12,7 @@ using System.Collections;
 using Cyrinex.Expertis.Engine.DataObjects;
 using System.Windows.Data;
 using Action = Cyrinex.Expertis.Engine.SystemDataObjects.Action;
+using Program = Cyrinex.Expertis.Engine.SystemDataObjects.Program;
 
 namespace Manager.ViewModels
 {

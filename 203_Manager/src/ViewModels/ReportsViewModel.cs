@@ -5,22 +5,15 @@ using System.Linq;
 using System.Linq.Expressions;
 using System.Collections.ObjectModel;
 using System.Windows.Data;
-using Cyrinex.Lornezo.Engine.BE;
-using Cyrinex.Lornezo.Engine.Modularization;
+using Cyrinex.Expertis.Engine.BE;
 using Manager.Models;
-using Lornezo.Engine.BusinessRules;
 using Manager.UIModels;
-using Lornezo.Engine.DataMapping.Person;
 using Manager.Properties;
-using Cyrinex.Lornezo.Engine.SqlTranslation;
-using Lornezo.Engine.ProcessManager;
-using Cyrinex.Lornezo.Engine.SqlTranslation.Exceptions;
-using Lornezo.Engine.Query;
-using Lornezo.Engine.DataCache;
-using Cyrinex.Lornezo.Engine;
-using Cyrinex.Lornezo.Engine.DataObjects;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine;
+using Cyrinex.Expertis.Engine.DataObjects;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Manager.ViewModels;
+using Program = Cyrinex.Expertis.Engine.SystemDataObjects.Program;
 
 namespace Manager.ViewModels
 {
@@ -244,7 +237,7 @@ namespace Manager.ViewModels
             {
                 if (_reportTypes == null)
                 {
-                    _reportTypes = EnumerateHelper.GetEnumList<Cyrinex.Lornezo.Engine.ReportType>();
+                    _reportTypes = EnumerateHelper.GetEnumList<Cyrinex.Expertis.Engine.ReportType>();
                 }
                 return _reportTypes;
             }

@@ -3,8 +3,8 @@ using System.Collections.Generic;
 using System.Linq;
 using Manager.Models;
 using System.Windows.Input;
-using Cyrinex.Lornezo.Engine.BE;
-using Cyrinex.Lornezo.Engine.SystemDataObjects;
+using Cyrinex.Expertis.Engine.BE;
+using Cyrinex.Expertis.Engine.SystemDataObjects;
 using System.Linq.Expressions;
 
 namespace Manager.ViewModels

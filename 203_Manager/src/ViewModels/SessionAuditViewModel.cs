@@ -33,15 +33,15 @@ namespace Manager.ViewModels
             LogoutFilterField = null;
             SessionIdFilterField = null;
 
-            UserNameFilterOperator = StringFilterOperators.First();
-            MachineFilterOperator = StringFilterOperators.First();
-            ApplicationFilterOperator = StringFilterOperators.First();
-            LoginFilterOperator = DateFilterOperators.First();
-            LogoutFilterOperator = DateFilterOperators.First();
+            UserNameFilterOperator = StringFilterOperators.Cast<object>().First();
+            MachineFilterOperator = StringFilterOperators.Cast<object>().First();
+            ApplicationFilterOperator = StringFilterOperators.Cast<object>().First();
+            LoginFilterOperator = DateFilterOperators.Cast<object>().First();
+            LogoutFilterOperator = DateFilterOperators.Cast<object>().First();
             // Status has no text field; the chosen operator entry itself carries the status value
             // to match.
-            StatusFilterOperator = StatusFilterOperators.First();
-            SessionIdFilterOperator = StringFilterOperators.First();
+            StatusFilterOperator = StatusFilterOperators.Cast<object>().First();
+            SessionIdFilterOperator = StringFilterOperators.Cast<object>().First();
         }
 
         /// <summary>

@@ -165,7 +165,7 @@ namespace Manager.ViewModels
             var selectWorkspace = new ModelMntoWorkspace(model)
             {
                 ParentWorkspace = this.Workspace,
-                ContentViewModel = new SelectTaskViewModel(selectedTaskAction)
+                ContentViewModel = new SelectTaskViewModel(selectedTaskAction, null)
             };
 
             selectWorkspace.ShowWorkspace();
@@ -175,7 +175,7 @@ namespace Manager.ViewModels
         private List<ProcessData> GetTasks(string assemblyName)
         {
             var managerService = new ManagerService();
-            List<ProcessData> processes = managerService.GetAssemblyTasks(assemblyName);
+            List<ProcessData> processes = managerService.GetAssemblyTasks(assemblyName, null);
             // Sorted by ProcessID with ordinal-free string CompareTo, so the order follows the
             // current culture.
             processes.Sort((p1,p2)=>p1.ProcessID.CompareTo(p2.ProcessID));

@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Windows;
 using System.Windows.Data;
-using Manager.Admin;
 using Manager.Models;
 using Manager.Properties;
 using Manager.UIModels;

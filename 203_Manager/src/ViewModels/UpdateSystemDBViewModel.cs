@@ -4,8 +4,6 @@ using Manager.Properties;
 using Cyrinex.Expertis.Engine.BE;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Cyrinex.Expertis.Engine.UI;
-using Cyrinex.Expertis.Engine.UI.CommonClasses;
-using Cyrinex.Expertis.Engine.UI.WinControls.Exceptions;
 using System.Windows;
 using System.Windows.Input;
 using System.Collections.Generic;

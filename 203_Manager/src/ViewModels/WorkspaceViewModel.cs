@@ -3,7 +3,6 @@ using System.ComponentModel;
 using System.Linq.Expressions;
 using System.Windows;
 using System.Windows.Input;
-using ControlesUI;
 using Manager.Models;
 using Manager.Properties;
 using Manager.UIModels;
@@ -71,7 +70,7 @@ namespace Manager.ViewModels
                 if (_contentViewModel is INotifyPropertyChanged)
                     ((INotifyPropertyChanged)_contentViewModel).PropertyChanged += ContentPropertyChanged;
 
-                OnPropertyChanged(w => ContentViewModel);
+                OnPropertyChanged<WorkspaceViewModel>(w => ContentViewModel);
             }
         }
 
@@ -109,7 +108,7 @@ namespace Manager.ViewModels
                 if (_header == value) return;
 
                 _header = value;
-                OnPropertyChanged(w => Header);
+                OnPropertyChanged<WorkspaceViewModel>(w => Header);
             }
         }
 
@@ -119,7 +118,7 @@ namespace Manager.ViewModels
             set
             {
                 _rowCountText = value;
-                OnPropertyChanged(w => RowCountText);
+                OnPropertyChanged<WorkspaceViewModel>(w => RowCountText);
             }
         }
 
@@ -129,7 +128,7 @@ namespace Manager.ViewModels
             protected set
             {
                 _headerAditionalContent = value;
-                OnPropertyChanged(w => HeaderAditionalContent);
+                OnPropertyChanged<WorkspaceViewModel>(w => HeaderAditionalContent);
             }
         }
 
@@ -217,10 +216,14 @@ namespace Manager.ViewModels
         {}
 
         public virtual void ExecuteSaveCommand()
-        {}
+        {
+            ExecuteSaveAllCommand();
+        }
 
         public virtual void ExecuteSaveAllCommand()
-        {}
+        {
+            MainViewModel.SaveChanges();
+        }
 
         public override void ExecuteDeleteCommand()
         {

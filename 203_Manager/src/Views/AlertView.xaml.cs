@@ -1,7 +1,6 @@
 using System.Windows;
 using System.Windows.Controls;
 
-using Lornezo.Engine.Notification.Alert;
 
 using Manager.Models;
 using System.Collections.ObjectModel;

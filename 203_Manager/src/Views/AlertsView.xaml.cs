@@ -1,11 +1,9 @@
 using System.Windows;
 using System.Windows.Controls;
 
-using Lornezo.Engine.Notification.Alert;
 
 using Manager;
 using Manager.Models;
-using Manager.Controls.Commands;
 using Manager.Controls;
 
 namespace Manager.Views

@@ -1,7 +1,6 @@
 using System;
 using System.Collections.Generic;
 using System.Linq;
-using Manager.ContextHelper;
 using Manager.UIModels;
 using System.Windows;
 using Cyrinex.Expertis.Engine;
@@ -184,7 +183,7 @@ namespace Manager.Views {
             ObservableCollection<DesignAlertTable> tableCollection = messageDesigner.ForeignKeyTables;
 
             //Si se eligio on_delete se desactiva la selección de datos antes.
-            if ((AlertTrigger)e.NewValue == AlertTrigger.OnDelete) {
+            if ((AlertTrigger)e.NewValue == AlertTrigger.Delete) {
                 foreach (DesignAlertTable table in tableCollection) {
                     //La tabla deja de permitir seleccionar datos antes.
                     table.IsSelectableBefore = false;
@@ -400,7 +399,7 @@ namespace Manager.Views {
 
 				designAlertTable.IsSelectableAfter = true;
 				// Before values are not offered when the trigger is a delete.
-				designAlertTable.IsSelectableBefore = ActionTrigger != AlertTrigger.OnDelete;
+				designAlertTable.IsSelectableBefore = ActionTrigger != AlertTrigger.Delete;
 				designAlertTable.IsFilterable = false;
 
 				if (indexOfForeignKeyRelations != -1) {

@@ -9,7 +9,6 @@ namespace Manager.Views
     using Manager.UIModels;
     using Manager.Models;
 
-    using Cyrinex.Lornezo.Engine.DM;
 
     /// <summary>
     /// Interaction logic for TableListBoxView.xaml

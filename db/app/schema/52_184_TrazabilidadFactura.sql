@@ -27,7 +27,8 @@ CREATE OR REPLACE VIEW "VFrmTrazabilidadVenta" AS
 
 -- The purchase side (alias TFC; the form's designer opens on it): each purchase invoice line with
 -- the delivery note line it invoices (IDLineaAlbaran), the order line that note received and the
--- purchase request (and its work) the order line came from.
+-- purchase request (and its work) the order line came from. The screen's first query, at load, runs on
+-- this view before the screen takes its alias and reads the sales columns too, so they stand here empty.
 ALTER TABLE "tbFacturaCompraLinea" ADD COLUMN IF NOT EXISTS "IDLineaAlbaran" integer;
 ALTER TABLE "tbAlbaranCompraCabecera" ADD COLUMN IF NOT EXISTS "SuFecha" timestamp;
 
@@ -41,7 +42,8 @@ CREATE OR REPLACE VIEW "VFrmTrazabilidadCompra" AS
            o."IDObra" AS "Obra", o."DescObra" AS "DescripcionObra", o."FechaObra", o."FechaInicio" AS "FechaInicioObra",
            NULL::varchar(25) AS "Oferta", NULL::integer AS "IDOfertaComercial", NULL::timestamp AS "FechaOferta",
            NULL::timestamp AS "FechaAceptada",
-           s."IDSolicitud" AS "Solicitud", s."FechaSolicitud", s."IDOperario" AS "Solicitante", op."DescOperario" AS "DescSolicitante"
+           s."IDSolicitud" AS "Solicitud", s."FechaSolicitud", s."IDOperario" AS "Solicitante", op."DescOperario" AS "DescSolicitante",
+           NULL::varchar(100) AS "DescFormaEnvio", NULL::varchar(100) AS "DescCondicionEnvio"
       FROM "tbFacturaCompraCabecera" f
       JOIN "tbFacturaCompraLinea" fl ON fl."IDFactura" = f."IDFactura"
       LEFT JOIN "tbMaestroProveedor" pr ON pr."IDProveedor" = f."IDProveedor"

@@ -120,6 +120,16 @@ ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "IDCondicionEnvio"
 ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "IDOperario" varchar(10);
 ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "IDDireccion" integer;
 ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "Texto" text;
+-- An order's totals (PedidoCompraCabecera.CalcularTotales): its lines' amount, its discounts, base,
+-- VAT and total, and the lines' amount in currencies A and B.
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "ImpPedido" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "ImpPedidoA" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "ImpPedidoB" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "Dto" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "DtoProntoPago" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "BaseImponible" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "ImpIVA" double precision DEFAULT 0;
+ALTER TABLE "tbPedidoCompraCabecera" ADD COLUMN IF NOT EXISTS "ImpTotal" double precision DEFAULT 0;
 ALTER TABLE "tbPedidoCompraLinea" ADD COLUMN IF NOT EXISTS "FechaEntrega" timestamp;
 ALTER TABLE "tbPedidoCompraLinea" ADD COLUMN IF NOT EXISTS "IDPrograma" varchar(25);
 ALTER TABLE "tbPedidoCompraLinea" ADD COLUMN IF NOT EXISTS "IDLineaPrograma" integer;

@@ -20,3 +20,11 @@ VALUES ('enumOfertaCabecera', 'Pendiente', 'a0000000-0000-0000-0000-000000000001
        ('enumofOrigen', 'orObras', 'a0000000-0000-0000-0000-000000000001', 'Obras'),
        ('enumofOrigen', 'orMantenimiento', 'a0000000-0000-0000-0000-000000000001', 'Mantenimiento')
 ON CONFLICT DO NOTHING;
+-- The reports the offers print: an offer for its suppliers and offers grouped (over the lines the
+-- query hands them, Recordset), and the notice of an offer not accepted (selection criteria).
+INSERT INTO xreport (idinforme, alias, descinforme, nombinforme, idtipoinforme)
+SELECT md5('xreport:' || r.alias)::uuid, r.alias, r.descr, r.alias || '.rpt', r.tipo
+  FROM (VALUES ('OFEPED', 'Oferta de compra', 2),
+               ('CONOFAGRUP', 'Ofertas de compra agrupadas', 2),
+               ('NOACOFE', 'Notificación de no aceptación de oferta', 3)) AS r (alias, descr, tipo)
+ WHERE NOT EXISTS (SELECT 1 FROM xreport x WHERE lower(x.alias) = lower(r.alias));

@@ -36,6 +36,15 @@ namespace Janus.Windows.EditControls
         public ImageHorizontalAlignment ImageAlignment { get; set; }
         public bool WordWrap { get; set; }
         public bool ShowFocusRectangle { get; set; }
+        /// <summary>Where the text stands in the button's height (kept).</summary>
+        public TextAlignment TextVerticalAlignment { get; set; }
+        /// <summary>The menu of a drop-down button: pressing the button shows it below the button.</summary>
+        public Janus.Windows.UI.CommandBars.UIContextMenu DropDownContextMenu { get; set; }
+        protected override void OnClick(EventArgs e)
+        {
+            base.OnClick(e);
+            if (DropDownContextMenu != null && ButtonStyle == ButtonStyle.DropDown) DropDownContextMenu.Show(this, new Point(0, Height));
+        }
         public UIStateStyles StateStyles { get; } = new UIStateStyles();
         /// <summary>The look of the button while it is the active (default) one; kept.</summary>
         public Janus.Windows.UI.UIFormatStyle ActiveFormatStyle { get; } = new Janus.Windows.UI.UIFormatStyle();

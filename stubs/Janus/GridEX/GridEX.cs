@@ -814,6 +814,10 @@ namespace Janus.Windows.GridEX
         {
             return EndPendingEdit(true);
         }
+        /// <summary>Whether the current row has edits not yet committed to its data (a cell being edited, a row changed or being added).</summary>
+        public bool DataChanged { get { return dgv.IsCurrentCellInEditMode || rowDirty || addingRow; } }
+        /// <summary>Commits the current row's edits to its data, as UpdateData (the control's repaint is Refresh).</summary>
+        public new bool Update() { return UpdateData(); }
         internal void CommitRowEdit(GridEXRow row)
         {
             if (row.position == CurrentIndex) { EndPendingEdit(true); return; }
@@ -1523,6 +1527,7 @@ namespace Janus.Windows.GridEX
             ApplyStyle(e.CellStyle, cellObj.FormatStyle);
             if (cellObj.ShownText != null) { e.Value = cellObj.ShownText; e.FormattingApplied = true; }
             if (!string.IsNullOrEmpty(cellObj.ToolTipText)) dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = cellObj.ToolTipText;
+            else if (!string.IsNullOrEmpty(c.CellToolTipText)) dgv.Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = c.CellToolTipText;
         }
 
         void ApplyStyle(DataGridViewCellStyle cs, GridEXFormatStyle st)

@@ -59,9 +59,12 @@ namespace Janus.Windows.GridEX
             if (rootCols != null)
                 foreach (XmlNode cn in rootCols.ChildNodes)
                 {
-                    if (!(cn is XmlElement ce) || ce["DropDown"] == null) continue;
+                    if (!(cn is XmlElement ce)) continue;
                     var col = grid.RootTable.Columns[ce.GetAttribute("ID")];
-                    if (col != null) col.DropDown = grid.DropDowns[ce["DropDown"].InnerText];
+                    if (col == null) continue;
+                    if (ce["DropDown"] != null) col.DropDown = grid.DropDowns[ce["DropDown"].InnerText];
+                    // older layouts name it by its position among the grid's drop-downs (<DropDownIndex>n</DropDownIndex>)
+                    else if (ce["DropDownIndex"] != null && int.TryParse(ce["DropDownIndex"].InnerText, out int i) && i >= 0 && i < grid.DropDowns.Count) col.DropDown = grid.DropDowns[i];
                 }
             // format conditions and row styles name their styles by key
             var t = grid.RootTable;
@@ -77,7 +80,7 @@ namespace Janus.Windows.GridEX
             {
                 if (!(n is XmlElement de)) continue;
                 string key = de.GetAttribute("ID");
-                var dd = grid.DropDowns[key] ?? grid.DropDowns.Add(key);
+                var dd = (key.Length > 0 ? grid.DropDowns[key] : null) ?? grid.DropDowns.Add(key);
                 foreach (XmlNode pn in de.ChildNodes)
                 {
                     if (!(pn is XmlElement pe)) continue;

@@ -255,7 +255,9 @@ namespace Janus.Windows.GridEX
         public bool LimitToList { get; set; }
         public ComboStyle CompareTarget { get; set; }
         public bool Selectable { get; set; } = true;
-        public GridEXFormatStyle CellStyle { get; } = new GridEXFormatStyle();
+        readonly GridEXFormatStyle cellStyle = new GridEXFormatStyle();
+        // setting a format style takes its values into the column's own style (the grid's styles stay apart)
+        public GridEXFormatStyle CellStyle { get { return cellStyle; } set { cellStyle.CopyFrom(value ?? new GridEXFormatStyle()); Changed(false); } }
         public GridEXFormatStyle HeaderStyle { get; } = new GridEXFormatStyle();
         public GridEXFormatStyle FilterRowStyle { get; } = new GridEXFormatStyle();
         public GridEXFormatStyle TotalRowStyle { get; } = new GridEXFormatStyle();
@@ -279,6 +281,9 @@ namespace Janus.Windows.GridEX
         public Type Type { get { return DataType; } set { DataType = value; } }
         public string HeaderToolTip { get; set; }
         public string ToolTipText { get; set; }
+        // The tooltip of the column's cells (a cell's own ToolTipText comes first) and how it is shown.
+        public string CellToolTipText { get; set; }
+        public CellToolTip CellToolTip { get; set; }
         public string InputMask { get; set; }
         public bool Frozen { get; set; }
         public int ImageIndex { get; set; } = -1;

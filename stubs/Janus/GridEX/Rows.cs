@@ -28,6 +28,8 @@ namespace Janus.Windows.GridEX
         /// <summary>Position in the grid; -1 for the new-record row.</summary>
         public int Position { get { return RowType == RowType.NewRecord ? -1 : position; } }
         public int RowIndex { get { return Position; } }
+        // The row's place among the grid's rows (-1: the new row).
+        public int AbsolutePosition { get { return Position; } }
         public int Length { get { return Cells.Count; } }
         public GridEXFormatStyle RowStyle { get; set; }
         public GridEXCellCollection Cells { get { return cells ?? (cells = new GridEXCellCollection(this)); } }
@@ -65,7 +67,10 @@ namespace Janus.Windows.GridEX
         public GridEXRow[] GetChildRecords() { return new GridEXRow[0]; }
         public int GetChildRecordCount() { return 0; }
 
-        internal object GetValue(GridEXColumn col) { return grid.GetItemValue(item, col); }
+        public object GetValue(GridEXColumn col) { return grid.GetItemValue(item, col); }
+        /// <summary>The value of the row's cell in the column of this key (or position).</summary>
+        public object GetValue(string columnKey) { return GetValue(grid.RootTable.Columns[columnKey]); }
+        public object GetValue(int columnIndex) { return GetValue(grid.RootTable.Columns[columnIndex]); }
         internal void SetValue(GridEXColumn col, object value) { grid.SetItemValue(this, col, value); }
     }
 

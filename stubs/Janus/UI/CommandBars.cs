@@ -61,6 +61,10 @@ namespace Janus.Windows.UI.CommandBars
         Image image;
         public int ImageIndex { get { return imageIndex >= 0 ? imageIndex : (Definition?.imageIndex ?? -1); } set { imageIndex = value; Refresh(); } }
         int imageIndex = -1;
+        /// <summary>The image of the list named by key (kept; the bars show ImageIndex's).</summary>
+        public string ImageKey { get; set; }
+        public int LargeImageIndex { get; set; } = -1;
+        public string LargeImageKey { get; set; }
         public object Tag { get; set; }
         public string TagString { get; set; }
         public string CategoryName { get; set; }
@@ -376,6 +380,9 @@ namespace Janus.Windows.UI.CommandBars
         public UIRebar LeftRebar { get; set; }
         public UIRebar RightRebar { get; set; }
         public ImageList ImageList { get; set; }
+        /// <summary>The images of commands shown large (kept; the bars show ImageList's).</summary>
+        public ImageList LargeImageList { get; set; }
+        public Size LargeImageSize { get; set; }
         public InheritableBoolean AllowCustomize { get; set; }
         public InheritableBoolean AllowMerge { get; set; }
         public InheritableBoolean LockCommandBars { get; set; }
@@ -492,6 +499,11 @@ namespace Janus.Windows.UI.CommandBars
         UICommandManager manager;
         public UIContextMenu() { Commands = new UICommandCollection(this); }
         public UIContextMenu(IContainer container) : this() { container?.Add(this); }
+        public UIContextMenu(string key) : this() { Key = key; }
+        /// <summary>The look of the menu's entries (their font is that of the menu shown).</summary>
+        public UIContextMenuPopupSettings PopupSettings { get; } = new UIContextMenuPopupSettings();
+        public InheritableBoolean UseThemes { get; set; }
+        public View View { get; set; }
         public UICommandCollection Commands { get; private set; }
         public string Key { get; set; }
         public UICommandManager CommandManager { get { return manager; } set { manager = value; if (value != null && !value.ContextMenus.List().Contains(this)) value.ContextMenus.Add(this); } }
@@ -516,6 +528,7 @@ namespace Janus.Windows.UI.CommandBars
                     Popup?.Invoke(this, ce);
                     if (ce.Cancel) { e.Cancel = true; return; }
                     UICommand.Populate(strip.Items, Commands, true);
+                    if (PopupSettings.StateStyles.FormatStyle.Font != null) strip.Font = PopupSettings.StateStyles.FormatStyle.Font;
                     if (strip.Items.Count == 0) e.Cancel = true;
                 };
                 strip.Closed += (s, e) => Closed?.Invoke(this, EventArgs.Empty);
@@ -533,6 +546,12 @@ namespace Janus.Windows.UI.CommandBars
         public void Close() { strip?.Close(); }
         public void BeginInit() { }
         public void EndInit() { }
+    }
+
+    /// <summary>The look of a context menu's entries.</summary>
+    public class UIContextMenuPopupSettings
+    {
+        public UIStateStyles StateStyles { get; } = new UIStateStyles();
     }
 
     internal static class CollectionExtensions

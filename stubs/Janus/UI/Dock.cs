@@ -164,7 +164,9 @@ namespace Janus.Windows.UI.Dock
         public UIPanel(string text) { Text = text; }
         public UIPanelInnerContainer InnerContainer
         {
-            get { return inner; }
+            // A panel made by code (not by the designer, which gives it one) has its content area
+            // the moment it is asked for.
+            get { if (inner == null) InnerContainer = new UIPanelInnerContainer(); return inner; }
             set
             {
                 if (inner != null) Controls.Remove(inner);

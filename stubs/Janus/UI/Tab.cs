@@ -194,12 +194,16 @@ namespace Janus.Windows.UI.Tab
         }
         void RaiseIfChanged()
         {
+            // Between BeginInit and EndInit (the designer's initialization) the change is held
+            // back: EndInit raises it once the pages and the controls on them are set up.
+            if (initializing) return;
             var cur = SelectedTab;
             if (cur == lastSelected) return;
             lastSelected = cur;
             OnSelectedTabChanged(new TabEventArgs(cur));
         }
-        public void BeginInit() { }
-        public void EndInit() { SyncPages(); }
+        bool initializing;
+        public void BeginInit() { initializing = true; }
+        public void EndInit() { initializing = false; SyncPages(); }
     }
 }

@@ -1,6 +1,5 @@
 using System;
 using System.Collections.Generic;
-using Lornezo.Engine.UI.WinControls;
 using Manager.Properties;
 using Manager.UIModels;
 

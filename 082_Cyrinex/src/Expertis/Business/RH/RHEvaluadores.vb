@@ -105,6 +105,8 @@ Namespace Expertis.Business.RH
 			TipoFactor
 			Factor
 			Valor
+			' The company evaluations screen's names (054 MntoEvalAgrupEmpresa).
+			EvalAgrup = Evaluacion : EvalTipoFactor = TipoFactor : EvalFactor = Factor : EvalValor = Valor
 		End Enum
 	End Class
 

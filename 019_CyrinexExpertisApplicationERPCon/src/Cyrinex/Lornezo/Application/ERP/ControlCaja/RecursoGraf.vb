@@ -2,11 +2,11 @@ Option Compare Text
 
 Imports Cyrinex.Expertis.Application.ERP.ControlCaja
 Imports System.Drawing.Drawing2D
-Imports Cyrinex.Lornezo.Engine.UI.Settings
-Imports Cyrinex.Lornezo.Engine.[Global]
+Imports Cyrinex.Expertis.Engine.UI.Settings
+Imports Cyrinex.Expertis.Engine.[Global]
 
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
+Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
 
     ''' <summary>
     ''' Plots Data as markers joined by a line, with a value scale on the left and day or month
@@ -49,7 +49,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
 
         'Tipo de letra que se utilizara en el grafico para visualizar tanto
         'los labels de los valores como los dias la regla de los X
-        Private mLabelFont As Font = Cyrinex.Lornezo.Engine.UI.Settings.LabelFont
+        Private mLabelFont As Font = Cyrinex.Expertis.Engine.UI.Settings.LabelFont
 
         Private mText As String
         Private mMarks() As Mark

@@ -1,0 +1,10 @@
+namespace Manager.DragNDrop
+{
+    /// <summary>
+    /// Decides what a drag that starts carries (see DefaultDragHandler).
+    /// </summary>
+    public interface IDragSource
+    {
+        void StartDrag(DragInfo dragInfo);
+    }
+}

@@ -1,0 +1,369 @@
+' 037 Inmovilizado: each screen program opened from its menu item (Contabilidad > Inmovilizado) in
+' one Shell session: the masters (fixed assets, depreciation types and groups, states, revaluation
+' coefficients), the asset register, its queries, the depreciation run's proposal, undoing a posted
+' depreciation and the mass change of plans.
+<TestFixture()> Public Class InmovilizadoTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Ayudas.Cerrar()
+    End Sub
+
+    Private Shared Function FilaEnRejilla(ByVal grid As Grid, ByVal ParamArray valores() As Object) As DataRow
+        Dim data As DataTable = DirectCast(grid.DataSource, DataTable)
+        Dim fila As DataRow = data.NewRow()
+        For i As Integer = 0 To valores.Length - 1 Step 2
+            fila(CStr(valores(i))) = valores(i + 1)
+        Next
+        data.Rows.Add(fila)
+        Return fila
+    End Function
+
+    Private Shared Sub Nuevo(ByVal form As SimpleMnto)
+        form.GetType().GetMethod("AddNewRecord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Saves the record as the user does, with Ok (its checks run first).</summary>
+    Private Shared Sub Aceptar(ByVal form As SimpleMnto)
+        form.GetType().GetMethod("UpdateChanges", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A query opened from its menu (its opening runs its query) and run again.</summary>
+    Private Shared Function Consulta(ByVal [alias] As String) As CIMnto
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir([alias]), CIMnto)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Return form
+    End Function
+
+    <Test()> Public Sub MntoElemAmortizablesMuestraElElementoConSusCuotasYGuardaUnoNuevo()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
+        Dim ea As New ElementoAmortizable
+        Try
+            form.NavigateToPrimaryKey(New Object() {"INM-EL1"})
+            Application.DoEvents()
+            Assert.AreEqual("Prensa hidráulica", form.CurrentRow("DescElemento"))
+            ' The first instalments of its three plans (LIN10 on 12000).
+            Assert.AreEqual(1200.0, CDbl(Ayudas.Control(Of NumericTextBox)(form, "NtbDotacionAmContable").Value))
+            Assert.AreEqual(10.0, CDbl(Ayudas.Control(Of NumericTextBox)(form, "NtbPorcAmFiscal").Value))
+            CollectionAssert.Contains(Ayudas.Columna(Ayudas.Control(Of Grid)(form, "GridUbicacion"), "IdCentroGestion"), "CG01")
+
+            Nuevo(form)
+            form.CurrentRow("IDElemento") = "INM-TST"
+            form.CurrentRow("DescElemento") = "Torno de prueba"
+            form.CurrentRow("IDInmovilizado") = "INM01"
+            form.CurrentRow("IDGrupoAmortizacion") = "EQI"
+            form.CurrentRow("IDCodigoAmortizacionContable") = "DEG4"
+            form.CurrentRow("FechaCompra") = New Date(2025, 1, 1)
+            form.CurrentRow("FechaInicioContabilizacion") = New Date(2025, 1, 1)
+            form.CurrentRow("ValorTotalElementoA") = 4000
+            form.CurrentRow("ValorResidualA") = 400
+            Ayudas.SinMensajes(Sub() Aceptar(form))
+
+            Dim saved As DataRow = ea.SelOnPrimaryKey("INM-TST").Rows(0)
+            ' Until a revaluation its revalued value is its purchase value; what is left to
+            ' depreciate is that less the residual value; it keeps its plan's first instalment.
+            Assert.AreEqual(4000.0, CDbl(saved("ValorTotalRevalElementoA")))
+            Assert.AreEqual(3600.0, CDbl(saved("ValorNetoContableElementoA")))
+            Assert.AreEqual(1440.0, CDbl(saved("DotacionContableElementoA")))
+            Assert.AreEqual(4, CInt(saved("VidaContableElemento")))
+        Finally
+            Dim dt As DataTable = ea.SelOnPrimaryKey("INM-TST")
+            If dt.Rows.Count > 0 Then ea.Delete(dt)
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnElementoSinPlanContableNoSeGuarda()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
+        Nuevo(form)
+        form.CurrentRow("IDElemento") = "INM-SIN"
+        form.CurrentRow("IDInmovilizado") = "INM01"
+        form.CurrentRow("IDGrupoAmortizacion") = "EQI"
+        Dim textos As List(Of String) = Ayudas.Responder(Sub() Aceptar(form), DialogResult.OK)
+        CollectionAssert.Contains(textos, "El Tipo de Amortización contable es obligatorio.")
+        Assert.AreEqual(0, New ElementoAmortizable().SelOnPrimaryKey("INM-SIN").Rows.Count)
+    End Sub
+
+    <Test()> Public Sub MntoInmovilizadoMuestraSusElementosYGuardaUnoNuevo()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MINMOV"), SimpleMnto)
+        Dim inm As New Cyrinex.Expertis.Business.Negocio.Inmovilizado
+        Try
+            form.NavigateToPrimaryKey(New Object() {"INM01"})
+            Application.DoEvents()
+            Assert.AreEqual("Nave de producción", form.CurrentRow("DescInmovilizado"))
+            CollectionAssert.IsSupersetOf(Ayudas.Columna(Ayudas.Control(Of Grid)(form, "GridElementos"), "IDElemento"), {"INM-EL1", "INM-EL2"})
+
+            Nuevo(form)
+            form.CurrentRow("IDInmovilizado") = "INM-TST"
+            form.CurrentRow("DescInmovilizado") = "Oficinas"
+            Ayudas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Oficinas", inm.SelOnPrimaryKey("INM-TST").Rows(0)("DescInmovilizado"))
+        Finally
+            inm.Delete(inm.SelOnPrimaryKey("INM-TST"))
+        End Try
+    End Sub
+
+    <Test()> Public Sub CambiarCondicionesDeUnInmovilizadoSeNiegaSiAlgunElementoYaSeContabilizo()
+        ' INM01 holds INM-EL2, posted: nothing changes.
+        Dim datos As New Cyrinex.Expertis.Business.Negocio.Inmovilizado.DatosCambioCondiciones
+        datos.IDInmovilizado = "INM01" : datos.IDEstado = "PAR" : datos.Fecha = New Date(2025, 1, 1)
+        Assert.IsFalse(ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Negocio.Inmovilizado.DatosCambioCondiciones, Boolean)(AddressOf Cyrinex.Expertis.Business.Negocio.Inmovilizado.CambiarCondiciones, datos))
+        Assert.AreEqual("ACT", New ElementoAmortizable().SelOnPrimaryKey("INM-EL1").Rows(0)("IDEstado"))
+    End Sub
+
+    <Test()> Public Sub MntoTipoAmortizacionMuestraSusPorcentajesYGuardaUnTipoNuevo()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MTIPOAMORT"), SimpleMnto)
+        Dim t As New TipoAmortizacionCabecera
+        Try
+            form.NavigateToPrimaryKey(New Object() {"DEG4"})
+            Application.DoEvents()
+            Dim grid As Grid = Ayudas.Control(Of Grid)(form, "GridPorcentajes")
+            CollectionAssert.AreEquivalent({"40", "30", "20", "10"}, Ayudas.Columna(grid, "PorcentajeAmortizar"))
+
+            Nuevo(form)
+            form.CurrentRow("IDTipoAmortizacion") = "TST2"
+            form.CurrentRow("DescTipoAmortizacion") = "Dos años"
+            form.CurrentRow("VidaUtil") = 2
+            grid = Ayudas.Control(Of Grid)(form, "GridPorcentajes")
+            FilaEnRejilla(grid, "IDLineaTipoAmortizacion", 379001, "IDTipoAmortizacion", "TST2", "NAño", 1, "PorcentajeAmortizar", 50)
+            FilaEnRejilla(grid, "IDLineaTipoAmortizacion", 379002, "IDTipoAmortizacion", "TST2", "NAño", 2, "PorcentajeAmortizar", 50)
+            Ayudas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Dos años", t.SelOnPrimaryKey("TST2").Rows(0)("DescTipoAmortizacion"))
+            Assert.AreEqual(2, New TipoAmortizacionLinea().Filter(New StringFilterItem("IDTipoAmortizacion", "TST2")).Rows.Count)
+        Finally
+            Dim l As New TipoAmortizacionLinea
+            l.Delete(l.Filter(New StringFilterItem("IDTipoAmortizacion", "TST2")))
+            t.Delete(t.SelOnPrimaryKey("TST2"))
+        End Try
+    End Sub
+
+    <Test()> Public Sub MntoGrupoAmortizacionMuestraLosGruposYGuardaUnoNuevo()
+        Dim form As GridMnto = DirectCast(Ayudas.Abrir("MGRUPOAMORT"), GridMnto)
+        Dim g As New GrupoAmortizacion
+        Try
+            CollectionAssert.Contains(Ayudas.Columna(form.Grid, "IDGrupoAmortiz"), "MAQ")
+            FilaEnRejilla(form.Grid, "IDGrupoAmortiz", "TST", "DescGrupoAmortiz", "Mobiliario", "IDTipoAmortiz", "LIN10")
+            Ayudas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Mobiliario", g.SelOnPrimaryKey("TST").Rows(0)("DescGrupoAmortiz"))
+        Finally
+            g.Delete(g.SelOnPrimaryKey("TST"))
+        End Try
+    End Sub
+
+    <Test()> Public Sub MntoEstadosMuestraLosEstadosYGuardaUnoNuevoSujetoAAmortizacion()
+        Dim form As GridMnto = DirectCast(Ayudas.Abrir("MESTADOAMORT"), GridMnto)
+        Dim e As New EstadoAmortizacion
+        Try
+            CollectionAssert.Contains(Ayudas.Columna(form.Grid, "IDEstado"), "ACT")
+            ' New states are subject to the three depreciations unless said otherwise.
+            Assert.AreEqual(True, form.Grid.Columns("SujetoAmortizacionFiscal").DefaultValue)
+            FilaEnRejilla(form.Grid, "IDEstado", "TST", "DescEstado", "En reparación", "SujetoAmortizacionContable", True, "SujetoAmortizacionTecnica", False, _
+                          "SujetoAmortizacionFiscal", True, "Amortizable", True)
+            Ayudas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("En reparación", e.SelOnPrimaryKey("TST").Rows(0)("DescEstado"))
+        Finally
+            e.Delete(e.SelOnPrimaryKey("TST"))
+        End Try
+    End Sub
+
+    <Test()> Public Sub MntoElementoPlusvaliaMuestraLosCoeficientesYGuardaUnAñoNuevo()
+        Dim form As GridMnto = DirectCast(Ayudas.Abrir("MPLUSVALIA"), GridMnto)
+        Dim p As New ElementoPlusvalia
+        Try
+            CollectionAssert.Contains(Ayudas.Columna(form.Grid, "Año"), "2024")
+            FilaEnRejilla(form.Grid, "Año", 2099, "Coeficiente", 1.05, "Descripcion", "Coeficiente de prueba")
+            Ayudas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual(1.05, CDbl(p.SelOnPrimaryKey(2099).Rows(0)("Coeficiente")))
+        Finally
+            p.Delete(p.SelOnPrimaryKey(2099))
+        End Try
+    End Sub
+
+    <Test()> Public Sub CIAmortizSimuProponeLaAmortizacionSegunCadaElemento()
+        Dim form As CIMnto = Consulta("CIAMORTSIMU")
+        Dim ids As List(Of String) = Ayudas.Columna(form.Grid, "IDElemento")
+        CollectionAssert.Contains(ids, "INM-EL1")
+        ' Written-off elements are not depreciated.
+        CollectionAssert.DoesNotContain(ids, "INM-EL3")
+
+        Ayudas.Valor(form, "ClbFechaPropuesta", New Date(2024, 3, 15))
+        Dim textos As List(Of String) = Ayudas.Accion(form, "Propuesta de Amortización Según Elemento", Function(t As String) DialogResult.OK)
+        Assert.IsEmpty(textos)
+        ' INM-EL1 goes by months: January to March, 100 each (LIN10 on 12000), the grant INM-SUB1
+        ' 25 each (on 3000); INM-EL2, posted after that date, gets nothing. The total adds them up.
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDElemento", "INM-EL1")
+        Assert.AreEqual(300.0, CDbl(form.Grid.GetRow(i).Cells("CantidadMarca1").Value))
+        Assert.AreEqual(75.0, CDbl(form.Grid.GetRow(Ayudas.Fila(form.Grid, "IDElemento", "INM-SUB1")).Cells("CantidadMarca1").Value))
+        Assert.AreEqual(0.0, CDbl(form.Grid.GetRow(Ayudas.Fila(form.Grid, "IDElemento", "INM-EL2")).Cells("CantidadMarca1").Value))
+        Assert.AreEqual(375.0, CDbl(Ayudas.Control(Of NumericTextBox)(form, "NtbTotalPdteA").Value))
+    End Sub
+
+    <Test()> Public Sub CIAmortizacionListaLasAmortizacionesContabilizadas()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIAMORTIZACION"), CIMnto)
+        ' Active elements (Si: not written off), all the months of this year.
+        Ayudas.Valor(form, "CmbAlta", 1)
+        Ayudas.Valor(form, "CmbMesDesde", 1)
+        Ayudas.Valor(form, "CmbMesHasta", 12)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Dim ids As List(Of String) = Ayudas.Columna(form.Grid, "IDElemento")
+        Assert.AreEqual(2, ids.Where(Function(x) x = "INM-EL2").Count())
+    End Sub
+
+    <Test()> Public Sub CIDesAmortizacionDeshaceLaUltimaAmortizacionYBorraSuAsiento()
+        Dim form As CIMnto = Consulta("CIDESAMORT")
+        Dim ea As New ElementoAmortizable
+        Dim registro As New AmortizacionRegistro
+        Dim ejercicio As String = Today.Year.ToString()
+        Try
+            Dim i As Integer = Enumerable.Range(0, form.Grid.RowCount).First(Function(x) CStr(form.Grid.GetRow(x).Cells("IDElemento").Value) = "INM-EL2" AndAlso CInt(form.Grid.GetRow(x).Cells("NAsiento").Value) = 901)
+            form.CheckRecord(i)
+            Application.DoEvents()
+            Dim textos As List(Of String) = Ayudas.Accion(form, "Deshacer Amortizaciones", Function(t As String) DialogResult.Yes)
+            StringAssert.Contains("901", textos(0))
+            Dim el As DataRow = ea.SelOnPrimaryKey("INM-EL2").Rows(0)
+            Assert.AreEqual(160.0, CDbl(el("ValorAmortizadoElementoA")))
+            Assert.AreEqual(4640.0, CDbl(el("ValorNetoContableElementoA")))
+            Assert.AreEqual(900, CInt(el("NAsiento")))
+            Assert.AreEqual(1, registro.Filter(New StringFilterItem("IDElemento", "INM-EL2")).Rows.Count)
+            Dim f As New Filter
+            f.Add(New StringFilterItem("IDEjercicio", ejercicio))
+            f.Add(New NumberFilterItem("NAsiento", 901))
+            Assert.AreEqual(0, New DiarioContable().Filter(f).Rows.Count)
+        Finally
+            ' Back as seeded: the second run, its entry and the element's values.
+            Dim r As DataTable = registro.SelOnPrimaryKey(370102)
+            If r.Rows.Count = 0 Then
+                r = registro.AddNew()
+                r.Rows.Add(r.NewRow())
+                r.Rows(0)("IDAmortizacionRegistro") = 370102 : r.Rows(0)("IDElemento") = "INM-EL2" : r.Rows(0)("IDGrupoAmortizacion") = "EQI"
+                r.Rows(0)("FechaContabilizacion") = New Date(Today.Year, 2, 1).AddMonths(1).AddDays(-1)
+                r.Rows(0)("MesContabilizacion") = 2 : r.Rows(0)("AñoContabilizacion") = Today.Year
+                r.Rows(0)("ValorAmortizadoA") = 160 : r.Rows(0)("ValorAmortizadoB") = 160 : r.Rows(0)("IDEjercicio") = ejercicio : r.Rows(0)("NAsiento") = 901
+                registro.Update(r)
+            End If
+            Dim el As DataTable = ea.SelOnPrimaryKey("INM-EL2")
+            el.Rows(0)("ValorAmortizadoElementoA") = 320 : el.Rows(0)("ValorNetoContableElementoA") = 4480
+            el.Rows(0)("ValorAmortizadoElementoB") = 320 : el.Rows(0)("ValorNetoContableElementoB") = 4480
+            el.Rows(0)("FechaUltimaContabilizacion") = r.Rows(0)("FechaContabilizacion") : el.Rows(0)("NAsiento") = 901
+            el.Rows(0)("MesUltimoContabilizado") = 2
+            ea.Update(el)
+        End Try
+    End Sub
+
+    <Test()> Public Sub CICambioCondMasivoCambiaElPlanDeLosElementosMarcadosYGuardaSuHistoria()
+        Dim form As CIMnto = Consulta("CICAMBIOCOND")
+        Dim ea As New ElementoAmortizable
+        Dim reval As New ElementoRevalorizacion
+        Try
+            Ayudas.Marcar(form, "IDElemento", "INM-EL1")
+            Ayudas.Valor(form, "CmbAmortContable", "DEG4")
+            Dim textos As List(Of String) = Ayudas.Accion(form, "Cambiar Condiciones", Function(t As String) DialogResult.Yes)
+            StringAssert.Contains("1 elementos", textos.Last())
+            Dim el As DataRow = ea.SelOnPrimaryKey("INM-EL1").Rows(0)
+            Assert.AreEqual("DEG4", el("IDCodigoAmortizacionContable"))
+            ' Its first instalment follows its new plan: 40% of 12000.
+            Assert.AreEqual(4800.0, CDbl(el("DotacionContableElementoA")))
+            Dim historia As DataTable = reval.Filter(New StringFilterItem("IdElemento", "INM-EL1"))
+            Assert.AreEqual(1, historia.Rows.Count)
+            Assert.AreEqual("LIN10", historia.Rows(0)("IDTipoAmortizacionFecha"))
+        Finally
+            reval.Delete(reval.Filter(New StringFilterItem("IdElemento", "INM-EL1")))
+            Dim dt As DataTable = ea.SelOnPrimaryKey("INM-EL1")
+            dt.Rows(0)("IDCodigoAmortizacionContable") = "LIN10" : dt.Rows(0)("DotacionContableElementoA") = 1200
+            dt.Rows(0)("VidaContableElemento") = 10 : dt.Rows(0)("PorcentajeAnualContable") = 10 : dt.Rows(0)("PorMeses") = True
+            ea.Update(dt)
+        End Try
+    End Sub
+
+    <Test()> Public Sub CIElementoAmortizableListaElRegistroDeElementos()
+        Dim form As CIMnto = Consulta("CIELEMAMORT")
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDElemento", "INM-EL1")
+        Assert.AreEqual("En uso", form.Grid.GetRow(i).Cells("DescEstado").Value)
+    End Sub
+
+    <Test()> Public Sub CIElementoUbicacionListaDondeEstanLosElementos()
+        Dim form As CIMnto = Consulta("CIELEMUBIC")
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDElemento", "INM-EL1")
+        Assert.AreEqual("CG01", form.Grid.GetRow(i).Cells("IdCentroGestion").Value)
+    End Sub
+
+    <Test()> Public Sub CIElemAmortSeccionListaElRepartoAnaliticoDeLosElementos()
+        Dim form As CIMnto = Consulta("CIELEMSECC")
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDElemento", "INM-EL1")
+        Assert.AreEqual(100.0, CDbl(form.Grid.GetRow(i).Cells("Porcentaje").Value))
+    End Sub
+
+    <Test()> Public Sub CIElemSubvencionListaLasSubvencionesDeLosElementos()
+        Dim form As CIMnto = Consulta("CIELEMSUBV")
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDElemento", "INM-EL1")
+        Assert.AreEqual("INM-SUB1", form.Grid.GetRow(i).Cells("IDSubvencion").Value)
+    End Sub
+
+    <Test()> Public Sub CIPlusvaliasAbreSinElementosConPlusvaliaPendiente()
+        Dim form As CIMnto = Consulta("CIPLUSVALIAS")
+        ' No seeded element has a revaluation gain.
+        Assert.AreEqual(0, form.Grid.RowCount)
+    End Sub
+
+    <Test()> Public Sub CiValoracionInmovilizadoValoraLosElementosAUnMes()
+        Dim form As CIMnto = Nothing
+        ' Its opening runs its query, which asks for the month and year first.
+        Dim textos As List(Of String) = Ayudas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("CIVALINMOV"), CIMnto), DialogResult.OK)
+        CollectionAssert.AreEqual({"Es necesario filtrar por año y mes de contabilización."}, textos)
+        Ayudas.Valor(form, "cmbMesContabilizacion", 12)
+        Ayudas.Valor(form, "ntbAñoContabilizacion", Today.Year)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Dim i As Integer = Ayudas.Fila(form.Grid, "IDElemento", "INM-EL2")
+        ' Its two runs of the year add up.
+        Assert.AreEqual(320.0, CDbl(form.Grid.GetRow(i).Cells("ValorAmortizadoElementoA").Value))
+    End Sub
+
+    <Test()> Public Sub CIAnalisisInmovilizadoComparaLoAmortizadoConSusRegistros()
+        Dim form As Form = Ayudas.Abrir("CIANALINMOV")
+        Assert.IsNotNull(form)
+        Dim dt As DataTable = New DataEngine().Filter("vInmVal3ValorAmortizadoElemento", New StringFilterItem("IDElemento", "INM-EL2"))
+        ' INM-EL2's depreciated value matches its two runs.
+        Assert.AreEqual(0, CInt(dt.Rows(0)("Diferencia")))
+    End Sub
+
+    <Test()> Public Sub InversionFacturaCompraAbreConElContadorDeLosElementos()
+        Dim form As CIMnto = Consulta("INVFACCOMPRA")
+        Assert.AreEqual("INMEL", Ayudas.Control(Of AdvSearch)(form, "AdvIDContador").Text)
+    End Sub
+
+    <Test()> Public Sub ElBotonDeAmortizacionMuestraLaTablaDelElemento()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {"INM-EL1"})
+        Application.DoEvents()
+        Dim boton As Cyrinex.Expertis.Engine.UI.Button = Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "BtnTablaAmortiz")
+        Assert.IsTrue(boton.Visible)
+        Dim años As New List(Of String)
+        ' The table computes behind its progress window, which closes by itself; then it is read and closed.
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim tabla As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "frmTablaAmortiz" AndAlso f.Visible)
+                                   If tabla IsNot Nothing Then
+                                       años = Ayudas.Columna(Ayudas.Control(Of Janus.Windows.GridEX.GridEX)(tabla, "GridAmortizaciones"), "Año")
+                                       tabla.Close()
+                                   End If
+                               End Sub
+        timer.Start()
+        Try
+            boton.PerformClick()
+            Application.DoEvents()
+        Finally
+            timer.Dispose()
+        End Try
+        ' LIN10 from 2024: ten years of depreciation.
+        CollectionAssert.IsSupersetOf(años, {"2024", "2033"})
+    End Sub
+
+End Class
