@@ -14,6 +14,8 @@ Public Class CISearchDocu
     Enum EnumAccion
         Guardar = 1000
         Imprimir = 1001
+        ' The purchase order's "Imprimir Documento" (046) checks its items' documents for printing.
+        vfrmPedidoCompraDocumentosAsociadosArticulo = Imprimir
     End Enum
 #End Region
 

@@ -239,7 +239,7 @@ Public Class UsrPanelPpalAuto
 
         ' Keeps the text after the last backslash and drops only the last extension: "a.b.pdf"
         ' gives "a.b", "readme" stays "readme". With no backslash the whole string is kept.
-        intPosicion = path.LastIndexOf("\")
+        intPosicion = path.LastIndexOfAny(New Char() {"\"c, IO.Path.DirectorySeparatorChar})
         Dim nombre As String = path.Substring(intPosicion + 1)
         intPosicion = nombre.LastIndexOf(".")
         If CInt(intPosicion) >= 0 Then

@@ -67,7 +67,7 @@ Public Class CIAccionesFormativas
     Private Sub AccionCopiaAccionFormativa()
         ' Both a training group and a year are required, since the copy and the new action are
         ' tied to them; otherwise only a warning is shown.
-        If Global.Length(advIdGrupoFormacion.Text) > 0 And Global.Length(cboAño.Value) > 0 Then
+        If [Global].Length(advIdGrupoFormacion.Text) > 0 And [Global].Length(cboAño.Value) > 0 Then
             ' With no rows in the grid the copy does nothing and shows no message.
             If Grid.RowCount > 0 Then
                 Dim frmAccion As New frmCopiaAccionFormativa
@@ -90,7 +90,7 @@ Public Class CIAccionesFormativas
                                                                                 CInt(frmAccion.cboAño.Value), _
                                                                                 frmAccion.advIdContador.Text)
 
-                    Dim _Estado As General.LogProcess = ExpertisApp.ExecuteTask(Of RHAccionFormacion.dataCopiaAccionesFormativas, General.LogProcess)(AddressOf RHAccionFormacion.CopiaAccionesFormativas, _dataCopiaAF)
+                    Dim _Estado As Business.General.LogProcess = ExpertisApp.ExecuteTask(Of RHAccionFormacion.dataCopiaAccionesFormativas, Business.General.LogProcess)(AddressOf RHAccionFormacion.CopiaAccionesFormativas, _dataCopiaAF)
                     Me.Cursor = Windows.Forms.Cursors.Default
                     TratarResultadoCopiaAccionFormativa(_Estado)
                 Else
@@ -103,7 +103,7 @@ Public Class CIAccionesFormativas
     End Sub
 
     Private Sub AccionNuevaAccionFormativa()
-        If Global.Length(advIdGrupoFormacion.Text) > 0 And Global.Length(cboAño.Value) > 0 Then
+        If [Global].Length(advIdGrupoFormacion.Text) > 0 And [Global].Length(cboAño.Value) > 0 Then
             Dim ht As New Hashtable
 
             ht("IdGrupoFormacion") = advIdGrupoFormacion.Value
@@ -156,7 +156,7 @@ Public Class CIAccionesFormativas
 
         ' Text that matches no list item leaves a non-numeric value; the combo is emptied and
         ' focus stays on it.
-        If (Global.Length(cbxPrevistoReal.Text) > 0 AndAlso Not IsNumeric(cbxPrevistoReal.Value)) Then
+        If ([Global].Length(cbxPrevistoReal.Text) > 0 AndAlso Not IsNumeric(cbxPrevistoReal.Value)) Then
             e.Cancel = True
             cbxPrevistoReal.Value = DBNull.Value
             cbxPrevistoReal.Text = String.Empty

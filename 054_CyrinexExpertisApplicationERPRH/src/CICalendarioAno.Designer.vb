@@ -23,7 +23,7 @@ Partial Public Class CICalendarioAno
     Friend WithEvents lblAño As Cyrinex.Expertis.Engine.UI.Label
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim LayoutGrid As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
-        Dim resources As System.Resources.ComponentResourceManager = New System.Resources.ComponentResourceManager(GetType(CICalendarioAno))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CICalendarioAno))
         Me.ulbDescOperario = New Cyrinex.Expertis.Engine.UI.UnderLineLabel()
         Me.lblOperario = New Cyrinex.Expertis.Engine.UI.Label()
         Me.advOperario = New Cyrinex.Expertis.Engine.UI.AdvSearch()

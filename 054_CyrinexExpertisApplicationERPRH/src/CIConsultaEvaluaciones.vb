@@ -58,7 +58,7 @@ Public Class CIConsultaEvaluaciones
 
                 ' Without a closing date nothing is locked and no message appears. The checked
                 ' rows are still unchecked and the grid is reloaded below.
-                If ExpertisApp.Length(frmFechacierre.cbxFechaCierre.Value) > 0 Then
+                If Engine.Global.Length(frmFechacierre.cbxFechaCierre.Value) > 0 Then
                     Dim data As New ProcesosEvaluacionRiesgos.dataProtegerDesprotegerRevision(dt, CDate(frmFechacierre.cbxFechaCierre.Value))
                     ExpertisApp.ExecuteTask(Of ProcesosEvaluacionRiesgos.dataProtegerDesprotegerRevision)(AddressOf ProcesosEvaluacionRiesgos.ProtegerDesprotegerRevision, data)
                     ExpertisApp.GenerateMessage("Los registros se han actualizado correctamente.")
@@ -74,7 +74,7 @@ Public Class CIConsultaEvaluaciones
             Me.Execute()
 
         Else
-            ExpertisApp.GenerateMessage("No ha seleccionado ninguna evaluación.", , MessageBoxIcon.Warning)
+            ExpertisApp.GenerateMessage("No ha seleccionado ninguna evaluación.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
     End Sub
 
@@ -97,7 +97,7 @@ Public Class CIConsultaEvaluaciones
             Me.Execute()
 
         Else
-            ExpertisApp.GenerateMessage("No ha seleccionado ninguna evaluación.", , MessageBoxIcon.Warning)
+            ExpertisApp.GenerateMessage("No ha seleccionado ninguna evaluación.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
     End Sub
 

@@ -25,7 +25,7 @@ Partial Public Class CIFinalizacionPeriodoPrueba
     Private Sub LoadGridActions()
         Dim oMIAte As Expertis.Engine.UI.Action
         'Action
-        oMIAte = Grid.Actions.Add("Abrir Ficha Trabajador", New Expertis.Engine.UI.ActionProcedure(AddressOf AbrirTrabajador), ExpertisApp.GetIcon("businessman.ico", Nothing))
+        Grid.Actions.Add("Abrir Ficha Trabajador", New Expertis.Engine.UI.ActionProcedure(AddressOf AbrirTrabajador), ExpertisApp.GetIcon("businessman.ico", Nothing))
     End Sub
 
     Private Sub AbrirTrabajador()

@@ -111,7 +111,7 @@ Public Class CITrabajadoresRangoEdad
 
         '------------------------------------------------------------------------------------
 
-        mdtRangos = New RHRangoEdad().Filter(Nothing, Nothing, Nothing)
+        mdtRangos = New RHRangoEdad().Filter(CType(Nothing, IFilter), Nothing, Nothing)
 
     End Sub
 
@@ -312,7 +312,7 @@ Public Class CITrabajadoresRangoEdad
                 ' The total is summed over the whole RHEmpresaRangoEdad data for this company,
                 ' year and month, not over the filtered query. So the shares of one row add up to
                 ' 100 only when every range of that month is present.
-                Dim iTotal As Integer = CInt(New RHEmpresaRangoEdad().Filter(Nothing, Nothing, Nothing).Compute("SUM(NumContratos)", filtroEI.Compose(New AdoFilterComposer)))
+                Dim iTotal As Integer = CInt(New RHEmpresaRangoEdad().Filter(CType(Nothing, IFilter), Nothing, Nothing).Compute("SUM(NumContratos)", filtroEI.Compose(New AdoFilterComposer)))
 
                 If driEI.Length > 0 Then
                     ' The column name is built from IdRangoEdad plus a suffix. It must match a

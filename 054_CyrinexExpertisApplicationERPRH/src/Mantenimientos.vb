@@ -121,7 +121,7 @@ Partial Public Class MntoRHOficio
         Dim dt As DataTable
         ' Data is only loaded at run time, so the form designer never queries the database.
         If Not DesignMode Then
-            dt = New DataEngine().Filter("tbDatosEmpresa", Nothing, Nothing, Nothing, False, False)
+            dt = New DataEngine().Filter("tbDatosEmpresa", CType(Nothing, IFilter), Nothing, Nothing, False, False)
             ' The company default is set only when exactly one company row comes back; with
             ' none or several, IDEmpresa gets no default.
             If Not dt Is Nothing AndAlso dt.Rows.Count = 1 Then

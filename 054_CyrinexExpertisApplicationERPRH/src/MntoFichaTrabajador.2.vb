@@ -351,7 +351,7 @@ Partial Public Class MntoFichaTrabajador
         Dim dtDropDown As DataTable
         Dim idiomaNivelBE As New RHIdiomaNivel
         'Establece el combo de selección de Nivel de idiomas en el Grid de idiomas según los datos registrados en Tablas
-        dtDropDown = idiomaNivelBE.Filter(Nothing)
+        dtDropDown = idiomaNivelBE.Filter(CType(Nothing, IFilter))
         ' One DataTable is shared by all five level columns, so every column offers the same level
         ' list.
         GridPerfilIdiomas.Columns("Habla").DropDown.SetDataBinding(dtDropDown, String.Empty)
@@ -363,7 +363,7 @@ Partial Public Class MntoFichaTrabajador
         'Establece el combo de selección de valoracion en el Grid de encuesta de Satisfacción
         Dim encuestaResultadoBE As New RHEncuestaResultado
 
-        dtDropDown = encuestaResultadoBE.Filter(Nothing)
+        dtDropDown = encuestaResultadoBE.Filter(CType(Nothing, IFilter))
         GridResultadoEncuesta.Columns("IDResultado").DropDown.SetDataBinding(dtDropDown, String.Empty)
 
     End Sub

@@ -27,7 +27,7 @@ Partial Public Class MntoSanciones
     Private Sub LoadEnumTipoSancion()
 
         ' The Tipo column offers the enumRHTipoSancion entries as its choices.
-        PopulateValueList("enumRHTipoSancion", Me.Grid.Columns("Tipo"))
+        EnumData.PopulateValueList("enumRHTipoSancion", Me.Grid.Columns("Tipo"))
     End Sub
 
     Private Sub LoadConfigToolbar()

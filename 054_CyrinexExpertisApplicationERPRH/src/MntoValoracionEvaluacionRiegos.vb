@@ -137,7 +137,7 @@ Public Class MntoValoracionEvaluacionRiegos
 
 			' Valuations are reloaded only when there is at least one consequence.
 			' Grid_UpdatingCell and UpdateData both work on this table.
-			mdtRiesgoValoracion = New RHRiesgoValoracion().Filter(Nothing, Nothing, Nothing)
+			mdtRiesgoValoracion = New RHRiesgoValoracion().Filter(CType(Nothing, IFilter), Nothing, Nothing)
 
 			' Without clearing, a reload would stack rows on the previous ones.
 			mdtGrid.Rows.Clear()

@@ -212,7 +212,7 @@ Partial Class frmADDCalendarioReferencia
         Me.cbxAño.DesignTimeLayout = cbxAñoDesignTimeLayout
         CType(Me.cbxAño, Janus.Windows.GridEX.EditControls.MultiColumnCombo).DisplayMember = "Año"
         Me.cbxAño.Location = New System.Drawing.Point(84, 60)
-        CType(Me.cbxAño, Janus.Windows.GridEX.EditControls.EditBase).MaxLength = 4
+        CType(Me.cbxAño, Janus.Windows.GridEX.EditControls.ComboBase).MaxLength = 4
         Me.cbxAño.Name = "cbxAño"
         CType(Me.cbxAño, Janus.Windows.GridEX.EditControls.MultiColumnCombo).SelectedIndex = -1
         CType(Me.cbxAño, Janus.Windows.GridEX.EditControls.MultiColumnCombo).SelectedItem = Nothing

@@ -68,7 +68,7 @@ Partial Public Class frmCalendarioPartes
         Me.CldPartes.PnlOptions.Visible = False
         ' The leave types are loaded only once and kept on later calls to LoadForm.
         If Me.CldPartes.dsAttributes Is Nothing Then
-            Me.CldPartes.dsAttributes = New RHTipoIT().Filter(Nothing, Nothing, Nothing)
+            Me.CldPartes.dsAttributes = New RHTipoIT().Filter(CType(Nothing, IFilter), Nothing, Nothing)
         End If
         ' The calendar stays hidden while it is activated and its data is assigned.
         Me.CldPartes.Visible = False

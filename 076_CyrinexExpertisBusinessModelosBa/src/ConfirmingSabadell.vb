@@ -52,7 +52,7 @@ Public Class ConfirmingSabadell
             Dim CodigoTitoPago As String
 
             ' Datos de la empresa
-            Dim DatosEmpresa As DataTable = New DatosEmpresa().Filter(Nothing, Nothing, Nothing)
+            Dim DatosEmpresa As DataTable = New DatosEmpresa().Filter()
 
             '' Datos del banco
             Dim DtDatosBanco As DatosBancoFicheros = ProcessServer.ExecuteTask(Of DataFicheros, DatosBancoFicheros) _

@@ -8,6 +8,9 @@ Partial Public Class CentroGestion
         PedidoVenta
         Albaranes
         Facturas
+        ' The promotions' invoicing (043): the sales invoices of the projects, counted as Facturas.
+        Obra
+        Contratos
     End Enum
 
     ''' <summary>

@@ -68,7 +68,7 @@ Public Class GenerarVencimientos
     ''' nothing.
     ''' </summary>
     <Task()> _
-    Public Shared Sub g(ByVal data As datosGeneracionVtos, ByVal services As ServiceProvider)
+    Public Shared Sub GenerarVencimientos(ByVal data As datosGeneracionVtos, ByVal services As ServiceProvider)
         If data.TipoGeneracion = datosGeneracionVtos.enumTipoVencimiento.VencimientoModelo Then
             ProcessServer.ExecuteTask(Of datosGeneracionVtos)(AddressOf GenerarVencimientosModelo, data, services)
         ElseIf data.TipoGeneracion = datosGeneracionVtos.enumTipoVencimiento.VencimientoFinal Then

@@ -23,7 +23,9 @@ namespace Cyrinex.Expertis.Engine.DAL
         // The production planner's name of the default mode, a statement that returns no rows.
         Defaulted = ExecuteNonQuery,
         // The configurator's name of a query that gives a table.
-        Search = ExecuteReader
+        Search = ExecuteReader,
+        // The files part's name of a statement run for its effect alone (a delete).
+        NoAction = ExecuteNonQuery
     }
     /// <summary>
     /// Database access contract. The Sys variants run against the system database; the others run

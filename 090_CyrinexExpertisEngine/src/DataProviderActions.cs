@@ -60,7 +60,9 @@ namespace Cyrinex.Expertis.Engine
         recordInsert = NewRecord, recordDelete = Delete, recordUpdate = Update, recordSearch = Find,
         recordCopy = NewRecord, recordRefresh = Refresh, View = GoRecord, FilterByFilter = All,
         // The till (019): the record shown, read again.
-        SameRecord = GoRecord
+        SameRecord = GoRecord,
+        // The purchase order screen (046): the current record read again, and the records of a filter.
+        RefreshLast = Refresh, gotoWithFilter = All
 			}
 			#endregion
 }

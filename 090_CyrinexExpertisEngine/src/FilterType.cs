@@ -33,6 +33,8 @@ namespace Cyrinex.Expertis.Engine
         Automatic = 5,
         // ... and the documents query (033 CIDocumentos) Auto for the same.
         Auto = Automatic,
+        // ... and the purchase order's documents (046) External for a list of item codes as text.
+        External = String,
         // ... and the item price updates StartByString for a text code.
         StartByString = String,
         // ... and the projects ArrayString for a list of line ids given as an array.

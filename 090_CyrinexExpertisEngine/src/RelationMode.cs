@@ -57,6 +57,8 @@ namespace Cyrinex.Expertis.Engine
         // The documents panel's property search grid (033 UsrPanelPpal), filled by code.
         Calculate = NoRelation,
         // The quality process screen's attribute grids (011), filled by code (Columns).
-        Columns = NoRelation
+        Columns = NoRelation,
+        // The profitability allocation dialog's share grids (053 frmRepartoRentabilidad), filled by code.
+        NotSet = NoRelation
     }
 }

@@ -119,4 +119,13 @@ Public Enum RecordsState
     Updated = Modified
     ' ... and the quality plans screen (011): a record shown with no pending changes (Exisiting).
     Exisiting = Saved
+    ' ... and the promotions screen (043): a new record not saved yet (PendingNew), and a record
+    ' possibly locked by another user, which it reads again when activated (PosibleLocked: a state
+    ' the screen bases here never enter, having no record locks).
+    PendingNew = [New]
+    PosibleLocked = 8
+    ' The purchase order screen's (046) names: no record, a record shown to edit, and a new one.
+    NoExistRecord = Initialize
+    EditRecord = Saved
+    Adding = [New]
 End Enum

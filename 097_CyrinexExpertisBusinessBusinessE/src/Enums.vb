@@ -680,6 +680,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumtdPedidoCompra = PedidoCompra
         ' ... and the work orders' invoicing's name for the sales invoices it creates (041).
         FactureVenta = FacturaVenta
+        ' ... and the promotions' invoicing (043).
+        TipoFacturacion = FacturaVenta
 
     End Enum
 End Namespace
@@ -738,6 +740,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' ... and the till's (019), for the invoices of its tickets.
         Facturas = tfNormal
         Venta = tfNormal
+        ' ... and the promotions' invoicing (043): the invoices of their due dates and the units' final ones.
+        FacturaObraPromocion = tfPromocionObra
+        AnticipoFactObra = tfPromocionObraFinal
     End Enum
 End Namespace
 
@@ -774,6 +779,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoFacturacionPromociones
         PorLocal
         PorCliente
+        ' ... or none: one invoice per due date (043).
+        SinAgrupar
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -981,6 +988,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omtmAlquiler = tpalquiler
         toAlquiler = tpalquiler
         Promocion = tpObraPromo
+        ' The promotions screen's (043) names: the promotion itself (OProForma) and the works made for
+        ' its units (OParaLocales), which its search leaves out.
+        OProForma = tpObraPromo
+        OParaLocales = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1176,6 +1187,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         FicheroPlanoFijo
         FicheroXML
         FicheroPlanoDelimitado
+        Ficherotexto = FicheroPlanoFijo
+        XML = FicheroXML
+        Delimitado = FicheroPlanoDelimitado
+        Impresion = 3
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1334,6 +1349,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' quantity goes into stock: normal lines (no bits), components and rentals; not kits (their
         ' components do) nor subcontracted operations.
         EnStock = aclComponente Or aclRealquiler
+        ' The purchase order screen's (046) names: a material line and any other line are plain lines;
+        ' a line of a document (kept, not edited) and a concept line (no warehouse) are kinds of
+        ' line this data model does not make.
+        aclTipoMateria = aclNormal
+        aclTipoOtro = aclNormal
+        TipoLineaDocumento = 5
+        TipoLineaConcepto = 6
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1419,6 +1441,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Tasa = 6
         ' ... and a line of an order brought to the ticket already paid for (LineaPagoTPV).
         LineaPagoTPV = 7
+        ' The purchase order screen's (046) child line of an order's history (shown in its own style).
+        LineaHistoricoPedidosAlbaran = 8
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2158,6 +2182,14 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         optvNormal
         optvAnticipo
         optvFinal
+        ' The promotions' names (043): an ordinary invoice of a due date (Factura, Venta), an advance
+        ' invoiced on account of the unit (AnticipoFactObra) and the unit's final invoice, which takes
+        ' its advances (Final, Anticipos).
+        Factura = optvNormal
+        Venta = optvNormal
+        AnticipoFactObra = optvAnticipo
+        Final = optvFinal
+        Anticipos = optvFinal
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2331,6 +2363,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ottfSemana
         ottfMes
         ottfAño
+        ' The promotion model's (043) default cadence: days counted from the start date.
+        Fecha = ottfDia
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

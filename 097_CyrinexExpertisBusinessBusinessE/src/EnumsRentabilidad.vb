@@ -18,6 +18,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PartidaDiarioContable = cnDiarios
         PartidaPartesTrabajo = cnPartesTrabajo
         PartidaGastos = cnGastos
+        Factura = cnFacturaCompra
+        VentaBruta = cnFacturaVenta
+        Apunte = cnDiarios
+        AlbaranUni = cnPartesTrabajo
+        Nomina = cnGastos
     End Enum
 
     ''' <summary>
@@ -51,6 +56,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Articulo = 4
         Tipo = 5
         Familia = 6
+        Empresa = Cliente
+        Fabricante = Articulo
+        AgrupacionFamilias = Tipo
+        GestorComercial = 7
+        RepresentanteLegal = 8
+        RepresentanteEcr = 9
     End Enum
 
 End Namespace

@@ -189,6 +189,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Enviado = pclpedido
         Recibido = pclparcservido
         Cerrado = pclCerrado
+        ' The purchase order screen's (046) names: a new line pending (PdPdte), a line received in full
+        ' (lnpServido), a line still open to price updates, ordered with nothing received
+        ' (pclActualizacionPrecio), and a line given up (pclPerdida), closed.
+        PdPdte = pclpedido
+        lnpServido = pclservido
+        pclActualizacionPrecio = pclpedido
+        pclPerdida = pclCerrado
     End Enum
 
     Public Enum enumpvlEstado
@@ -455,6 +462,96 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         DefinicionAtributoXML
         BucleXMLInfinito
         EncodingXML
+        Alineacion
+        BalContAnterior
+        Bloque
+        BucleEntidad
+        BucleEstatico
+        BucleEstaticoCalculado
+        BucleFiltrado
+        BucleRecordset
+        BucleSQL
+        BucleTabla
+        BucleTablaFiltrado
+        Cabecera
+        Codigo
+        CodigoActividad
+        CodigoAuxiliar2
+        CodigoAuxiliar3
+        CodigoBalances
+        CodigoBalancesSituacion
+        CodigoMunicipio
+        CodigoPresentacionModelo340
+        Constante
+        Consulta
+        Contenido
+        ContenidoXMLAtributo
+        Dato
+        DatoCalculado
+        DatosIniciales
+        DatosTablaGen
+        Declaration
+        Decode
+        DefinicionEntidad
+        Entidad
+        ExpresionMatematica
+        Fichero
+        FicheroDinamico
+        FicheroDinamicoEstructura
+        Formato
+        FormuladeConsulta
+        Imagen
+        Importe
+        issConsultaSQL
+        Longitud
+        Modelo
+        Nodo
+        NodoDependiente
+        NodoXML
+        NumeroIdentificacionFiscal
+        PeriodosLiquidacion
+        Procedimiento
+        ProcedimientoAlmacenado
+        Relleno
+        SQL
+        Tabla
+        TablaDinamica
+        TablaDinamicaCascada
+        TablaDinamicaEstructura
+        TablaFija
+        tbBucle
+        tbBucleVista
+        tbCodigoPostal
+        tbCodigoProvincia
+        tbDeclaracionExport
+        tbDeclaracionImport
+        tbDefinicionAtributoXML
+        tbFichDefinición
+        tbSubBucle
+        tbSubBucleVista
+        tbTipoBucleConsulta
+        tbTipoCampoLiteral
+        tbTipoFamilia
+        tbTotales
+        tbTotalesVista
+        TextoEstatico
+        TotalesCampo
+        Validacion
+        ValorBaseDatos
+        ValorBaseDatosCodigoSQL
+        ValorBucle
+        ValorBucleModoEstructura
+        Vista
+        CampoExtra
+        FileReceivers
+        InvestmentLine
+        Invoice
+        LegalLiteral
+        Linea
+        LiteralesItems
+        ReceiverSeq
+        Selec
+        TaxableAmount
     End Enum
 
     Public Enum enumtrTipoOperacion

@@ -636,7 +636,7 @@ End Function
 <Task()> Public Shared Function ObtenerNombreFichero(ByVal urlFicheroOrigen As String, ByVal services As ServiceProvider) As String
   Dim ultimabarra As String
   ObtenerNombreFichero = ""
-  ultimabarra = urlFicheroOrigen.LastIndexOf("\")
+  ultimabarra = urlFicheroOrigen.LastIndexOfAny(New Char() {"\"c, IO.Path.DirectorySeparatorChar})
   ObtenerNombreFichero = Right(urlFicheroOrigen, urlFicheroOrigen.Length - ultimabarra)
 
 End Function

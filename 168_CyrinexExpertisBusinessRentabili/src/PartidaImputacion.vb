@@ -449,6 +449,18 @@ Public Class PartidaImputacion
                 strSelect = "SELECT IDPais AS ID , DescPais AS Descripcion, SUM(CASE WHEN IG = 'I' THEN Importe ELSE 0 END) AS Ingreso, -1 * SUM(CASE WHEN IG = 'G' THEN Importe ELSE 0 END) AS Gasto "
                 strGroup = "GROUP BY IDPais, DescPais"
 
+            Case RentabilidadClasif.GestorComercial
+                strSelect = "SELECT IDGestorComercial AS ID , DescGestorComercial AS Descripcion, SUM(CASE WHEN IG = 'I' THEN Importe ELSE 0 END) AS Ingreso, -1 * SUM(CASE WHEN IG = 'G' THEN Importe ELSE 0 END) AS Gasto "
+                strGroup = "GROUP BY IDGestorComercial, DescGestorComercial"
+
+            Case RentabilidadClasif.RepresentanteLegal
+                strSelect = "SELECT NIFRepresentanteLegal AS ID , NIFRepresentanteLegal AS Descripcion, SUM(CASE WHEN IG = 'I' THEN Importe ELSE 0 END) AS Ingreso, -1 * SUM(CASE WHEN IG = 'G' THEN Importe ELSE 0 END) AS Gasto "
+                strGroup = "GROUP BY NIFRepresentanteLegal"
+
+            Case RentabilidadClasif.RepresentanteEcr
+                strSelect = "SELECT IDRepresentanteEcr AS ID , DescRepresentanteEcr AS Descripcion, SUM(CASE WHEN IG = 'I' THEN Importe ELSE 0 END) AS Ingreso, -1 * SUM(CASE WHEN IG = 'G' THEN Importe ELSE 0 END) AS Gasto "
+                strGroup = "GROUP BY IDRepresentanteEcr, DescRepresentanteEcr"
+
             Case RentabilidadClasif.Articulo
                 strSelect = "SELECT IDArticulo AS ID , DescArticulo AS Descripcion, SUM(CASE WHEN IG = 'I' THEN Importe ELSE 0 END) AS Ingreso, -1 * SUM(CASE WHEN IG = 'G' THEN Importe ELSE 0 END) AS Gasto "
                 strGroup = "GROUP BY IDArticulo, DescArticulo"

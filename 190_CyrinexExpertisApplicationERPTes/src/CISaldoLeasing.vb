@@ -79,8 +79,8 @@ Public Class CISaldoLeasing
             ' The difference bounds are inclusive, despite the ">" and "<" labels. They filter the
             ' returned table's view, not the query. For example, 100 and 500 keep rows from 100 to
             ' 500.
-            If Not NtbDiferenciaMayor.Value Is Nothing Then f.Add("Diferencia", FilterOperator.GreaterThanOrEqual, NtbDiferenciaMayor.Value, FilterType.Numeric)
-            If Not NtbDiferenciaMenor.Value Is Nothing Then f.Add("Diferencia", FilterOperator.LessThanOrEqual, NtbDiferenciaMenor.Value, FilterType.Numeric)
+            If [Global].Length(NtbDiferenciaMayor.Value) > 0 Then f.Add("Diferencia", FilterOperator.GreaterThanOrEqual, NtbDiferenciaMayor.Value, FilterType.Numeric)
+            If [Global].Length(NtbDiferenciaMenor.Value) > 0 Then f.Add("Diferencia", FilterOperator.LessThanOrEqual, NtbDiferenciaMenor.Value, FilterType.Numeric)
             EntityName = "PagoPeriodico"
             ViewName = "vCtlCIComparacionSaldoLeasing"
             Table.DefaultView.RowFilter = f.Compose(New AdoFilterComposer)

@@ -376,9 +376,15 @@ Public Class ConsolidaDCManiobra
             ' SqlBulkCopy writes straight to the table, so the validate tasks of this class do
             ' not run for these rows. With no column mappings, columns match by position, so
             ' dt must keep the staging table's column order.
+            If TypeOf cn Is System.Data.SqlClient.SqlConnection Then
             Dim bulkCopy As SqlBulkCopy = New SqlBulkCopy(CType(cn, System.Data.SqlClient.SqlConnection))
             bulkCopy.DestinationTableName = cnEntidad
             bulkCopy.WriteToServer(dtactualdiario)
+            Else
+                ' A connection of another provider (the PostgreSQL stand-in) has no bulk copy: the
+                ' rows go through the engine.
+                AdminData.SetData(dtactualdiario, False)
+            End If
 
 
         End If
@@ -706,8 +712,11 @@ Public Class ConsolidaDCManiobra
                     End If
 
                     Dim cn As System.Data.Common.DbConnection = AdminData.GetSessionConnection.Connection
-                    Dim bulkCopy As SqlBulkCopy = New SqlBulkCopy(CType(cn, System.Data.SqlClient.SqlConnection))
+                    Dim bulkCopy As SqlBulkCopy = Nothing
+                    If TypeOf cn Is System.Data.SqlClient.SqlConnection Then
+                        bulkCopy = New SqlBulkCopy(CType(cn, System.Data.SqlClient.SqlConnection))
                     bulkCopy.DestinationTableName = cnEntidad
+                    End If
                     Dim ldDistmot As List(Of Object) = (From dr1 As DataRow In dt Select dr1("Mes")).Distinct.ToList
                     ' Each month is written and then rounded and retyped in SQL, so the
                     ' updates touch only rows already copied.
@@ -718,7 +727,7 @@ Public Class ConsolidaDCManiobra
                         For Each dr3 As DataRow In lds
                             dras.ImportRow(dr3)
                         Next
-                        bulkCopy.WriteToServer(dras)
+                        If bulkCopy Is Nothing Then AdminData.SetData(dras, False) Else bulkCopy.WriteToServer(dras)
                         'ACTUALIZAR
 
                         Dim Updateimpotes As String

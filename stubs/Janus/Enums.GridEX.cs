@@ -14,7 +14,9 @@ namespace Janus.Windows.GridEX
     public enum ButtonStyle { AlwaysVisible, AutoEdit, Automatic, BrowseButton, BrowseEllipsis, BrowseEllipsisButton, Button, ButtonCell, ButtonEmbedded, Custom, DropDown, DropDownButton, EditButton, Ellipsis, EllipsisButton, EmbeddedControl, Image, NoBorder, NoBorders, NoButton, None, PushButton, TextBox, ButtonCombo, Default }
     public enum GridArea { Address, Cards, Cell, CellButton, CellCalendarButton, CellChildren, CellDropDown, CellEditorControl, CellValue, Column, ColumnButton, ColumnButtonArea, ColumnHeader, Content, ContextMenu, Data, DropDown, ExpandableCell, FilterRow, GroupByArea, GroupRow, Header, HeaderRow, ImageCell, InsertEditCell, NewRecordRow, NewRowCell, Record, RecordArea, RecordNavigator, RecordOrColumnHeader, RecordPlusHeader, RecordPreview, RecordRow, RecordSelector, RecordSelectorArea, Records, Row, RowHeader, RowIndicator, TopBorder, AfterHeader, BeforeHeader, Caption, CardCell, GroupByBox, GroupByBoxArea, HeaderCell, RecordsField, TotalRow,
         // The row selector at the left of a row is the row header the grid reports.
-        RowSelector = RowHeader }
+        RowSelector = RowHeader,
+        // A click on a record's cells (the purchase order screen, 046).
+        Cells = Cell }
     public enum NumericEditNullBehavior { AllowDBNull, AllowNull, BlanksControlValueAndHasErrorSetToNothing, ClearAlways, DBNull, Empty, EmptyString, KeepNull, Null, ResetValue, SetDBNullValue, SetToDBNull, SetToMinValue, StrictNull, UseEmptyStringForNull, ValidateZeroForValidValues, Value, ValueIsNull, Zero, ZeroOrNothing, ZeroValue }
     public enum TextAlignment { Empty, Near, Center, Far }
     public enum ColumnType { Text, Button, CheckBox, Image, ImageAndText, TextBox }

@@ -178,7 +178,8 @@ namespace Janus.Windows.EditControls
         bool showPercentage;
         public UIProgressBar() { }
         public bool ShowPercentage { get { return showPercentage; } set { showPercentage = value; Invalidate(); } }
-        public VisualStyle VisualStyle { get; set; }
+        // The progress bar takes the UI library's styles (023's FrmProcesoCopia sets Office2007).
+        public Janus.Windows.UI.VisualStyle VisualStyle { get; set; }
     }
 
     /// <summary>The colour picker of a UIColorButton.</summary>

@@ -1,11 +1,12 @@
 Option Compare Text
-Imports Microsoft.WindowsAzure.StorageClient
+Imports Microsoft.WindowsAzure.Storage.Blob
 Imports Microsoft.Win32
 
-Imports Microsoft.WindowsAzure
+Imports Microsoft.WindowsAzure.Storage
+Imports Microsoft.WindowsAzure.Storage.Auth
 
 
-Namespace Expertis.Business.Cloud
+Namespace Global.Lornezo.Business.Cloud
 
     ''' <summary>
     ''' Thin wrapper over blob storage. Documents are addressed by container name and blob name.
@@ -24,7 +25,9 @@ Namespace Expertis.Business.Cloud
             Dim blobContainer = BlobClient.GetContainerReference(containerName)
             Dim blob = blobContainer.GetBlobReference(blobName)
 
-            Return blob.DownloadByteArray()
+            Dim ms As New IO.MemoryStream
+            blob.DownloadToStream(ms)
+            Return ms.ToArray()
 
         End Function
         Public Sub UploadDocument(ByVal containerName As String, ByVal blobName As String, ByVal blob() As Byte)
@@ -35,8 +38,8 @@ Namespace Expertis.Business.Cloud
             VerifyContainer(containerName)
 
             Dim blobContainer = BlobClient.GetContainerReference(containerName)
-            Dim cloudBlob = blobContainer.GetBlobReference(blobName)
-            cloudBlob.UploadByteArray(blob)
+            Dim cloudBlob = blobContainer.GetBlockBlobReference(blobName)
+            cloudBlob.UploadFromByteArray(blob, 0, blob.Length)
 
         End Sub
         Public Function Exists(ByVal containerName As String, ByVal blobName As String) As Boolean
@@ -55,7 +58,7 @@ Namespace Expertis.Business.Cloud
                 ' Built once on first use over HTTPS. AccountName and AccountKey are read only at
                 ' that point, so later changes to them have no effect on this instance.
                 If _storageAccount Is Nothing Then
-                    _storageAccount = New CloudStorageAccount(New StorageCredentialsAccountAndKey(AccountName, AccountKey), True)
+                    _storageAccount = New CloudStorageAccount(New StorageCredentials(AccountName, AccountKey), True)
                 End If
                 Return _storageAccount
             End Get
@@ -78,7 +81,7 @@ Namespace Expertis.Business.Cloud
 
             ' CreateIfNotExist returns True only when the container was created by this call.
             ' Permissions are therefore set only on new containers, and existing ones keep theirs.
-            If blobContainer.CreateIfNotExist() Then
+            If blobContainer.CreateIfNotExists() Then
 
                 blobContainer.SetPermissions( _
                         New BlobContainerPermissions() With { _
@@ -93,8 +96,8 @@ Namespace Expertis.Business.Cloud
                 ' rethrown rather than read as false.
                 blob.FetchAttributes()
                 Return True
-            Catch ex As StorageClientException
-                If ex.ErrorCode = StorageErrorCode.ResourceNotFound Then
+            Catch ex As StorageException
+                If ex.RequestInformation.HttpStatusCode = 404 Then
                     Return False
                 Else
                     Throw

@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Application.ERP.RH
-Namespace Global.Cyrinex.Lornezo.Application.ERP.RH
+Namespace Global.Cyrinex.Expertis.Application.ERP.RH
 Partial Class frmCierreEvaluaciones
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -12,11 +12,11 @@ Partial Class frmCierreEvaluaciones
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents lblFechaAprobacion As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents pnlBottom As Cyrinex.Lornezo.Engine.UI.Panel
-    Friend WithEvents cbxFechaCierre As Cyrinex.Lornezo.Engine.UI.CalendarBox
-    Friend WithEvents cmbCancelar As Cyrinex.Lornezo.Engine.UI.Button
-    Friend WithEvents CmbAceptar As Cyrinex.Lornezo.Engine.UI.Button
+    Friend WithEvents lblFechaAprobacion As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents pnlBottom As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents cbxFechaCierre As Cyrinex.Expertis.Engine.UI.CalendarBox
+    Friend WithEvents cmbCancelar As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents CmbAceptar As Cyrinex.Expertis.Engine.UI.Button
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
 
@@ -25,11 +25,11 @@ Partial Class frmCierreEvaluaciones
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.cbxFechaCierre = New Cyrinex.Lornezo.Engine.UI.CalendarBox
-        Me.lblFechaAprobacion = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.pnlBottom = New Cyrinex.Lornezo.Engine.UI.Panel
-        Me.cmbCancelar = New Cyrinex.Lornezo.Engine.UI.Button
-        Me.CmbAceptar = New Cyrinex.Lornezo.Engine.UI.Button
+        Me.cbxFechaCierre = New Cyrinex.Expertis.Engine.UI.CalendarBox
+        Me.lblFechaAprobacion = New Cyrinex.Expertis.Engine.UI.Label
+        Me.pnlBottom = New Cyrinex.Expertis.Engine.UI.Panel
+        Me.cmbCancelar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.CmbAceptar = New Cyrinex.Expertis.Engine.UI.Button
         Me.pnlBottom.suspendlayout()
         Me.SuspendLayout()
         '

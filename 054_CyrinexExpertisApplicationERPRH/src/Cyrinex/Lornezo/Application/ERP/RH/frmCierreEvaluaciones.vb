@@ -1,21 +1,15 @@
 Imports Cyrinex.Expertis.Application.ERP.RH
 #Region "Imports Lornezo"
 
-Imports Cyrinex.Lornezo.Application.ERP.CommonClasses
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.Global
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.General.Reglas
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.RH.RHGeneral
-Imports Cyrinex.Lornezo.Application.ERP.Oficio
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.Global
+Imports Cyrinex.Expertis.Engine.BE
 
 #End Region
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.RH
+Namespace Global.Cyrinex.Expertis.Application.ERP.RH
 Partial Public Class frmCierreEvaluaciones
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     Public Sub New()
         MyBase.New()
@@ -58,7 +52,7 @@ Partial Public Class frmCierreEvaluaciones
 
         ' The check uses the control's text, not Value; an empty text is taken as no date entered.
         If Len(cbxFechaCierre.Text) = 0 Then
-            LornezoApp.GenerateMessage("La fecha de cierre es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ExpertisApp.GenerateMessage("La fecha de cierre es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
         Return True

@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Application.ERP.RH
-Namespace Global.Cyrinex.Lornezo.Application.ERP.RH
+Namespace Global.Cyrinex.Expertis.Application.ERP.RH
 Partial Class frmCopiaPlantilla
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -12,12 +12,12 @@ Partial Class frmCopiaPlantilla
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents lblIdPlantilla As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents txtIdPlantilla As Cyrinex.Lornezo.Engine.UI.TextBox
-    Friend WithEvents lblDescPlantilla As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents txtDescPlantilla As Cyrinex.Lornezo.Engine.UI.TextBox
-    Friend WithEvents cmbCancelar As Cyrinex.Lornezo.Engine.UI.Button
-    Friend WithEvents CmbAceptar As Cyrinex.Lornezo.Engine.UI.Button
+    Friend WithEvents lblIdPlantilla As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtIdPlantilla As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDescPlantilla As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtDescPlantilla As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents cmbCancelar As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents CmbAceptar As Cyrinex.Expertis.Engine.UI.Button
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
 
@@ -26,12 +26,12 @@ Partial Class frmCopiaPlantilla
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.lblIdPlantilla = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.txtIdPlantilla = New Cyrinex.Lornezo.Engine.UI.TextBox
-        Me.lblDescPlantilla = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.txtDescPlantilla = New Cyrinex.Lornezo.Engine.UI.TextBox
-        Me.cmbCancelar = New Cyrinex.Lornezo.Engine.UI.Button
-        Me.CmbAceptar = New Cyrinex.Lornezo.Engine.UI.Button
+        Me.lblIdPlantilla = New Cyrinex.Expertis.Engine.UI.Label
+        Me.txtIdPlantilla = New Cyrinex.Expertis.Engine.UI.TextBox
+        Me.lblDescPlantilla = New Cyrinex.Expertis.Engine.UI.Label
+        Me.txtDescPlantilla = New Cyrinex.Expertis.Engine.UI.TextBox
+        Me.cmbCancelar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.CmbAceptar = New Cyrinex.Expertis.Engine.UI.Button
         Me.SuspendLayout()
         '
         'lblIdPlantilla

@@ -3,22 +3,16 @@ Option Compare Text
 Imports Cyrinex.Expertis.Application.ERP.RH
 #Region "Imports Lornezo"
 
-Imports Cyrinex.Lornezo.Application.ERP.CommonClasses
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.Global
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.General.Reglas
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Business.RH
-Imports Cyrinex.Lornezo.Business.RH.RHGeneral
-Imports Cyrinex.Lornezo.Application.ERP.Oficio
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.Global
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Business.RH
 
 #End Region
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.RH
+Namespace Global.Cyrinex.Expertis.Application.ERP.RH
 Partial Public Class frmCopiaPlantilla
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     Public Sub New()
         MyBase.New()
@@ -55,13 +49,13 @@ Partial Public Class frmCopiaPlantilla
         ' Trim is only used for this test; IdPlantilla still returns the text as typed, spaces
         ' included.
         If txtIdPlantilla.Text.Trim = String.Empty Then
-            LornezoApp.GenerateMessage("Debe introducir un código para la nueva plantilla", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ExpertisApp.GenerateMessage("Debe introducir un código para la nueva plantilla", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.DialogResult = DialogResult.None
             txtIdPlantilla.Focus()
             Exit Sub
         End If
         If txtDescPlantilla.Text.Trim = String.Empty Then
-            LornezoApp.GenerateMessage("Debe introducir la descripción para la nueva plantilla", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ExpertisApp.GenerateMessage("Debe introducir la descripción para la nueva plantilla", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.DialogResult = DialogResult.None
             txtDescPlantilla.Focus()
             Exit Sub
@@ -71,7 +65,7 @@ Partial Public Class frmCopiaPlantilla
         dt = bPlantillaCabecera.SelOnPrimaryKey(txtIdPlantilla.Text)
         ' A null or empty table means the code is free.
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
-            LornezoApp.GenerateMessage("Ya existe este Código en la base de datos", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ExpertisApp.GenerateMessage("Ya existe este Código en la base de datos", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.DialogResult = DialogResult.None
             ' The code is cleared so another must be entered.
             txtIdPlantilla.Text = String.Empty
