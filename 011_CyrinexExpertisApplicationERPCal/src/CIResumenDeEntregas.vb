@@ -106,7 +106,7 @@ Public Class CIResumenDeEntregas
         If Not Dt Is Nothing AndAlso Dt.Rows.Count > 0 Then
             ' Double any quote in the customer ID so it cannot end the string literal in the
             ' Select expression. Only the first matching summary row is used for each grid row.
-            Dim Filas() As DataRow = Dt.Select("IDCliente = '" & Replace(e.Row.Cells("IDCliente").Value & String.Empty, "'", "''") & "'")
+            Dim Filas() As DataRow = Dt.Select("IDCliente = '" & Microsoft.VisualBasic.Replace(e.Row.Cells("IDCliente").Value & String.Empty, "'", "''") & "'")
             If Filas.Length > 0 Then
                 ' A rating index of exactly 100 shows image 0 (check2.ico). Any other value shows
                 ' image 1 (warning.ico).

@@ -22,7 +22,7 @@ Partial Public Class MntoCriteriosValoracion
         Me.components = New System.ComponentModel.Container()
         Dim GridEXLayout_Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
         Dim JanusLayoutReference1 As Janus.Windows.Common.Layouts.JanusLayoutReference = New Janus.Windows.Common.Layouts.JanusLayoutReference("GridEXLayoutData.ImageList.ImageStream")
-        Dim resources As System.Resources.ComponentResourceManager = New System.Resources.ComponentResourceManager(GetType(MntoCriteriosValoracion))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MntoCriteriosValoracion))
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()

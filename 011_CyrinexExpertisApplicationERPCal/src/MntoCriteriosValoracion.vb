@@ -35,7 +35,7 @@ Partial Public Class MntoCriteriosValoracion
 
 #Region " Enums "
     Private Sub LoadEnums()
-        EnumData.PopulateValueList(Enumeraciones.enumCriteriosCalidad, Me.Grid.Columns("TipoCriterio"))
+        EnumData.PopulateValueList("enumCriteriosCalidad", Me.Grid.Columns("TipoCriterio"))
     End Sub
 #End Region
 

@@ -39,10 +39,10 @@ Public Class MntoProcesoCalidad
         Dim dtMediosControl As DataTable
         Dim dtMuestras As DataTable
 
-        dtMediosControl = oMntoMedioControl.Filter(Nothing, Nothing, Nothing)
+        dtMediosControl = oMntoMedioControl.Filter()
 
         Muestra1 = New Muestra
-        dtMuestras = Muestra1.Filter(Nothing, Nothing, Nothing)
+        dtMuestras = Muestra1.Filter()
 
         With grdAtributos
             DirectCast(.Columns("IDMedioControl").DropDown, Janus.Windows.GridEX.GridEX).SetDataBinding(dtMediosControl, String.Empty)

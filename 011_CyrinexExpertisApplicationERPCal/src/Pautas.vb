@@ -122,17 +122,17 @@ Partial Public Class Pautas
 
     Private Function ObtenerMedios() As DataTable
         Dim busMedioControl As New MedioControl
-        Return busMedioControl.Filter(Nothing, Nothing, Nothing)
+        Return busMedioControl.Filter()
     End Function
 
     Private Function ObtenerResponsable() As DataTable
         Dim busResponsable As New Responsable
-        Return busResponsable.Filter(Nothing, Nothing, Nothing)
+        Return busResponsable.Filter()
     End Function
 
     Private Function ObtenerMuestra() As DataTable
         Dim busMuestra As New Muestra
-        Return busMuestra.Filter(Nothing, Nothing, Nothing)
+        Return busMuestra.Filter()
     End Function
 
     Protected Sub GridPautaLoadFormat()

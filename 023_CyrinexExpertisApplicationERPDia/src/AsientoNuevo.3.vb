@@ -300,7 +300,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         Case "IDTipoApunte"
           If Not Me.Grid.Columns("IDTipoApunte").DropDown.DataSource Is Nothing Then
             dt = Me.Grid.Columns("IDTipoApunte").DropDown.DataSource
-            strSistemas = (From dr As DataRow In mTiposApuntesSistema Select dr(TipoApunte.C_IDTipoApunte).ToString).Distinct.ToList
+            strSistemas = (From dr As DataRow In mTiposApuntesSistema Select IDTipoApunte = dr(TipoApunte.C_IDTipoApunte).ToString).Distinct.ToList
             ' The filter is cleared before it is rebuilt, so a filter from an earlier dropdown
             ' does not carry over.
             dt.DefaultView.RowFilter = Nothing

@@ -58,7 +58,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         ''Metodos con noticia a la capa de negocio
         Protected Overrides Sub SettingNeededData()
             'Datos Necesarios para el control
-            Me.mndAnalitica = New Cyrinex.Expertis.Business.Ficheros.AnaliticaND(enumtaTipoAnalitica.daTodos)
+            Me.mndAnalitica = New AnaliticaND(enumtaTipoAnalitica.daTodos)
             MyBase.AddDataItem(Me.mndAnalitica)
         End Sub
 

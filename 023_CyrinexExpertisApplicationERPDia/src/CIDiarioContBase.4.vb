@@ -240,7 +240,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 AddHandler frm.Disposed, AddressOf FrmActionClosed
             Else
                 ' Quoted puts the year in quotes inside the message.
-                ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", , Quoted(DiarioContableGeneral.mstrEjercicioActual))
+                ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Information, Quoted(DiarioContableGeneral.mstrEjercicioActual))
             End If
         End Sub
 
@@ -263,7 +263,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     AddHandler frmSimulacionContable.Closed, AddressOf FrmActionClosed
                 End If
             Else
-                ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", , Quoted(DiarioContableGeneral.mstrEjercicioActual))
+                ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Information, Quoted(DiarioContableGeneral.mstrEjercicioActual))
             End If
 
         End Sub
@@ -305,7 +305,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     End If
                 End If
             Else
-                ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", , Quoted(DiarioContableGeneral.mstrEjercicioActual))
+                ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Information, Quoted(DiarioContableGeneral.mstrEjercicioActual))
             End If
         End Sub
 

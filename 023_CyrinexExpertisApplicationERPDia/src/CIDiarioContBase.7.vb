@@ -182,7 +182,7 @@ Partial Public Class CIDiarioContBase
                     ' This query uses the grid's view with only the year and Oficial filters, so
                     ' non-official entries hidden by the current screen filters still block
                     ' renumbering.
-                    dt = (New BE.DataEngine).Filter(Nothing, Grid.ViewName, filtro)
+                    dt = (New BE.DataEngine).Filter(Grid.ViewName, filtro)
 
                     If dt.Rows.Count > 0 Then
                         ExpertisApp.GenerateMessage("Hay asientos no Oficiales en el Diario. No se renumerarán los asientos.", MessageBoxButtons.OK, MessageBoxIcon.Information)

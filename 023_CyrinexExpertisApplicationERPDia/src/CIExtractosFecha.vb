@@ -202,8 +202,8 @@ Public Class CIExtractosFecha
         If Not objFilterResult Is Nothing Then
             ' Amount bounds compare the absolute entry amount, and a bound of zero is not applied.
             ' A range of 100 to 500 keeps both 250 and -250 but drops -600.
-            If txtImporteDesde.Value <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.GreaterThanOrEqual, txtImporteDesde.Value, FilterType.Numeric)
-            If txtImporteHasta.Value <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.LessThanOrEqual, txtImporteHasta.Value, FilterType.Numeric)
+            If Nz(txtImporteDesde.Value, 0) <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.GreaterThanOrEqual, txtImporteDesde.Value, FilterType.Numeric)
+            If Nz(txtImporteHasta.Value, 0) <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.LessThanOrEqual, txtImporteHasta.Value, FilterType.Numeric)
             objFilterResult.Add("FechaApunte", FilterOperator.GreaterThanOrEqual, cFechaDesde.Value, FilterType.DateTime)
             objFilterResult.Add("FechaApunte", FilterOperator.LessThanOrEqual, cFechaHasta.Value, FilterType.DateTime)
         End If

@@ -65,8 +65,8 @@ Public Class CIExtractosProveedor
             ' The amount bounds apply to the absolute value of ImpApunteA, so debits and credits
             ' are filtered alike: with a lower bound of 100, an entry of -150 is kept and one of
             ' 50 is dropped. A bound of 0 means no limit on that side.
-            If txtImporteDesde.Value <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.GreaterThanOrEqual, txtImporteDesde.Value, FilterType.Numeric)
-            If txtImporteHasta.Value <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.LessThanOrEqual, txtImporteHasta.Value, FilterType.Numeric)
+            If Nz(txtImporteDesde.Value, 0) <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.GreaterThanOrEqual, txtImporteDesde.Value, FilterType.Numeric)
+            If Nz(txtImporteHasta.Value, 0) <> 0 Then objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.LessThanOrEqual, txtImporteHasta.Value, FilterType.Numeric)
 
             ' Both date conditions are added whatever the calendars hold. The typed FechaDesde and
             ' FechaHasta on the request are set only when the calendar holds a date.

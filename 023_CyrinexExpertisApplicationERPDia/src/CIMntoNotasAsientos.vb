@@ -41,7 +41,7 @@ Public Class CIMntoNotasAsientos
 		Dim arr() As DataRow = DirectCast(Grid.DataSource, DataTable).Select("IDCContable = '" & Replace(Grid.GetValue("IDCContable") & String.Empty, "'", "''") & "'")
 		dtDocumentos.Rows.Add(arr(0).ItemArray)
 
-		Dim Gestion As New Lornezo.Application.ERP.GlobalActions.ClsAltaDocumentosGD
+		Dim Gestion As New Cyrinex.Expertis.Application.ERP.GlobalActions.ClsAltaDocumentosGD
 		Gestion.AltaDocumentos("DiarioContable", dtDocumentos)
 		' Re-queries so row highlighting picks up the documents just added.
 		Me.Execute()
@@ -52,7 +52,7 @@ Public Class CIMntoNotasAsientos
 		Dim arr() As DataRow = DirectCast(Grid.DataSource, DataTable).Select("IDCContable = '" & Replace(Grid.GetValue("IDCContable") & String.Empty, "'", "''") & "'")
 		dtDocumentos.Rows.Add(arr(0).ItemArray)
 
-		Dim Gestion As New Lornezo.Application.ERP.GlobalActions.clsDocusRelacionadosGD
+		Dim Gestion As New Cyrinex.Expertis.Application.ERP.GlobalActions.clsDocusRelacionadosGD
 		Gestion.DocumentosRelacionados("DiarioContable", dtDocumentos)
 	End Sub
 
@@ -61,7 +61,7 @@ Public Class CIMntoNotasAsientos
 		Dim arr() As DataRow = DirectCast(Grid.DataSource, DataTable).Select("IDCContable = '" & Replace(Grid.GetValue("IDCContable") & String.Empty, "'", "''") & "'")
 		dtDocumentos.Rows.Add(arr(0).ItemArray)
 
-		Dim Gestion As New Lornezo.Application.ERP.GlobalActions.clsVinculaDocumentoGD
+		Dim Gestion As New Cyrinex.Expertis.Application.ERP.GlobalActions.clsVinculaDocumentoGD
 		Gestion.VinculaDocumentos("DiarioContable", dtDocumentos)
 	End Sub
 

@@ -1397,7 +1397,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                         strTextoPregunta = Traslate("Si sale no se realizará la contabilización. La cancelación de la contabilización no cancela la generación de la remesa. ¿Esta seguro de que quiere salir?")
                 End Select
 
-                If Me.GenerateMessage(strTextoPregunta, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
+                If ExpertisApp.GenerateMessage(strTextoPregunta, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                     e.Cancel = True
                 End If
 

@@ -5,7 +5,7 @@ Imports Cyrinex.Expertis.Engine.BE
 Imports Cyrinex.Expertis.Engine.BE.BusinessHelper
 Imports Cyrinex.Expertis.Engine.UI
 Imports Cyrinex.Expertis.Business.Negocio
-Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses.Task
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses
 Imports Cyrinex.Expertis.Business.General
 
 
@@ -185,12 +185,12 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             End If
             Return flValido
         End Function
-        Public Function ValidarDatos(ByVal FechaDesde As String, ByVal FechaHasta As String, ByVal ImporteDesde As Double, _
-                                     ByVal ImporteHasta As Double) As Boolean
+        Public Function ValidarDatos(ByVal FechaDesde As String, ByVal FechaHasta As String, ByVal ImporteDesde As Object, _
+                                     ByVal ImporteHasta As Object) As Boolean
 
             ' And evaluates both checks, so date and amount warnings can both appear.
             If ValidarFechas(FechaDesde, FechaHasta) And _
-                ValidarImportes(ImporteDesde, ImporteHasta) Then
+                ValidarImportes(Nz(ImporteDesde, 0), Nz(ImporteHasta, 0)) Then
 
                 Return True
 

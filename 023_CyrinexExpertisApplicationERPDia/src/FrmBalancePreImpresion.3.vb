@@ -388,7 +388,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
         Protected Overridable Sub SettingNivelesAnalitica()
             Dim objCC As New CentroCosteAnalitica
-            Dim dt As DataTable = objCC.Filter(Nothing, Nothing, Nothing)
+            Dim dt As DataTable = objCC.Filter(New Filter)
 
             ' With no cost centres the method returns before HabilitarControlesNivelAnalitica. The
             ' level frames then keep their designer state, and mNumNivelesAnalitica stays 0.

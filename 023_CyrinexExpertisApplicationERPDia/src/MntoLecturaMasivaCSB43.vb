@@ -204,8 +204,8 @@ Public Class MntoLecturaMasivaCSB43
                         vlLine = LineInput(vlFileHandle)
                         ' The file is opened in Binary mode, so stray CR or LF characters are
                         ' removed here before the record type is checked.
-                        vlLine = Replace(vlLine, Chr(13), String.Empty)
-                        vlLine = Replace(vlLine, Chr(10), String.Empty)
+                        vlLine = Strings.Replace(vlLine, Chr(13), String.Empty)
+                        vlLine = Strings.Replace(vlLine, Chr(10), String.Empty)
 
                         ' Header records start with "11". The line is padded to 81 characters and
                         ' then the file path is appended, so ValidarFicheroIntroducido sees the

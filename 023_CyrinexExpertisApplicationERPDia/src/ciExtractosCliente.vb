@@ -75,7 +75,7 @@ Public Class CIExtractosCliente
 
     Private Sub ConstruirFiltroConsulta(ByRef objFilterResult As CIMntoFilter)
         If Not (objFilterResult Is Nothing) Then
-            If (Me.txtImporteDesde.Value <> 0) Then
+            If (Nz(Me.txtImporteDesde.Value, 0) <> 0) Then
                 ' Both amount bounds apply to the absolute value of ImpApunteA, so debits and
                 ' credits are treated alike. For example, "Importe >= 100" matches both 150 and
                 ' -150. A bound of zero means no bound, so zero itself can never be used as a
@@ -83,7 +83,7 @@ Public Class CIExtractosCliente
                 objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.GreaterThanOrEqual, Me.txtImporteDesde.Value, FilterType.Numeric)
             End If
 
-            If (Me.txtImporteHasta.Value <> 0) Then
+            If (Nz(Me.txtImporteHasta.Value, 0) <> 0) Then
                 objFilterResult.Add("iif(ImpApunteA>=0,ImpApunteA,ImpApunteA*(-1))", FilterOperator.LessThanOrEqual, Me.txtImporteHasta.Value, FilterType.Numeric)
             End If
 

@@ -143,7 +143,7 @@ Public Class frmAnalitica
             Me.jsGrid.Columns("IDCentroCoste").Width = (MIntNiveles * 80)
         Else
             Me.jsGrid.Columns("IDCentroCoste").EditType = EditType.TextBox
-            Me.jsGrid.AdvSearchColumns.Add("CentroCosteAnalitica", "IDCentroCoste", "IDCentroCoste", Nothing)
+            Me.jsGrid.AdvSearchColumns.Add("CentroCosteAnalitica", "IDCentroCoste", "IDCentroCoste", CType(Nothing, Filter))
             SelCol = New ASSelectedColumn("DescCentroCoste", "DescCentroCoste")
             Me.jsGrid.AdvSearchColumns(0).SelectedColumns.Add(SelCol)
             IconAdvSearch = New Icon(Engine.UI.Resources.AdvSearchIcon, 16, 16)

@@ -91,7 +91,7 @@ Public Class frmAsientoReparto
             ExpertisApp.GenerateMessage("Debe indicar una Periodicidad válida.")
         ElseIf cbxFechaInicio.Value < DiarioContableGeneral.mdatFechaIniEjercicio OrElse cbxFechaFin.Value > DiarioContableGeneral.mdatFechaFinEjercicio Then
             'la fecha de proceso debe de estar comprendida entre la fecha de inicio y fin del ejercicio
-            ExpertisApp.GenerateMessage("El rango de Fechas es incorrecto para el ejercicio |.", , , DiarioContableGeneral.mstrEjercicioActual)
+            ExpertisApp.GenerateMessage("El rango de Fechas es incorrecto para el ejercicio |.", MessageBoxButtons.OK, MessageBoxIcon.Information, DiarioContableGeneral.mstrEjercicioActual)
         Else
             Return True
         End If

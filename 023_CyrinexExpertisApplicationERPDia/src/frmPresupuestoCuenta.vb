@@ -93,8 +93,8 @@ Public Class frmPresupuestoCuenta
 
   Private Sub AccionDistribuir()
     Dim strConfirm As String
-    Dim intButtons As Integer
-    Dim intIcon As Integer
+    Dim intButtons As MessageBoxButtons
+    Dim intIcon As MessageBoxIcon
     strConfirm = ("Se va a eliminar la distribución existente y se va a generar de nuevo.|¿Desea continuar?")
     intButtons = MessageBoxButtons.YesNo
     intIcon = MessageBoxIcon.Question

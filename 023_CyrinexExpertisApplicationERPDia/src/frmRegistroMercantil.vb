@@ -434,7 +434,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                         ' Amounts are rounded to the currency's import decimals and any comma
                         ' becomes a dot, so 1234,56 under a comma-decimal culture is stored as
                         ' "1234.56".
-                        drNewClave("Valor") = Replace(xRound(CDbl(dr.Item("Saldo2")), MonInfoA.NDecimalesImporte), ",", ".")
+                        drNewClave("Valor") = Microsoft.VisualBasic.Replace(xRound(CDbl(dr.Item("Saldo2")), MonInfoA.NDecimalesImporte), ",", ".")
                         drNewClave("EjercicioAnterior") = False
                         data.Claves.Rows.Add(drNewClave)
                     End If
@@ -447,7 +447,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                         ' The prior-year key is the current key with "9" appended, e.g. "12345"
                         ' becomes "123459".
                         drNewClave("Codigo") = dr.Item("ClaveRM") & "9"
-                        drNewClave("Valor") = Replace(xRound(CDbl(dr.Item("Saldo1")), MonInfoA.NDecimalesImporte), ",", ".")
+                        drNewClave("Valor") = Microsoft.VisualBasic.Replace(xRound(CDbl(dr.Item("Saldo1")), MonInfoA.NDecimalesImporte), ",", ".")
                         drNewClave("EjercicioAnterior") = True
                         data.Claves.Rows.Add(drNewClave)
                     End If
@@ -725,7 +725,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             ' The client reads the zip given in /DATOSENTRADA and writes its errors to
             ' DEPOSITO.log in the working directory.
             psiDepositoDigital.Arguments = " /CARGAR /NOMBRE:" & cnNombreDeposito & " /DATOSENTRADA:" & cnFicheroZip & " /ERRORES:" & strFicheroLog
-            Dim procDeposito As Process = Process.Start(psiDepositoDigital)
+            Dim procDeposito As System.Diagnostics.Process = System.Diagnostics.Process.Start(psiDepositoDigital)
             procDeposito.WaitForExit()
 
             Dim intSalidaYogile As Integer = -1

@@ -69,7 +69,7 @@ Public Class CIActivoHora
     Private Sub CIActivoHora_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
         Dim oData As DataTable
         ' Obtener los filtros...
-        Dim filtro As New MntoOT.DatosConsultaGastosPeriodoAgrupActivo
+        Dim filtro As New Cyrinex.Expertis.Business.Mnto.MntoOT.DatosConsultaGastosPeriodoAgrupActivo
         ' ... Avanzado
         filtro.IDOT = Engine.Global.Nz(Me.AdvNROT.Value, -1)
         ' State, type and the other searches pass their Text, not Value. Appending String.Empty
@@ -124,7 +124,7 @@ Public Class CIActivoHora
         filtro.IDPreventivo = Me.AdvPreventivo.Text & String.Empty
 
         ' Ejecución
-        oData = ExpertisApp.ExecuteTask(Of MntoOT.DatosConsultaGastosPeriodoAgrupActivo, DataTable)(AddressOf MntoOT.ConsultaGastosPeriodoAgrupadaActivo, filtro)
+        oData = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Mnto.MntoOT.DatosConsultaGastosPeriodoAgrupActivo, DataTable)(AddressOf Cyrinex.Expertis.Business.Mnto.MntoOT.ConsultaGastosPeriodoAgrupadaActivo, filtro)
 
         ' Asignación de la consulta al grid.
         Me.Grid.DataSource = oData

@@ -31,7 +31,7 @@ Public Class CIDCA
         Dim FechaDesdeMinima As Date = "1/1/2100"
         Dim FechaHastaMinima As Date = "1/1/1901"
 
-        Dim oDatos As New MntoOT.DatosConsultaDCA()
+        Dim oDatos As New Cyrinex.Expertis.Business.Mnto.MntoOT.DatosConsultaDCA()
         oDatos.Activo = Engine.Global.Nz(Me.AdvActivo.Value, String.Empty)
         oDatos.Defecto = Me.AdvDefecto.Value & String.Empty
         oDatos.Causa = Engine.Global.Nz(Me.AdvCausa.Value, String.Empty)
@@ -46,7 +46,7 @@ Public Class CIDCA
         oDatos.InicioHasta = Engine.Global.Nz(Me.ClbFechaInicioHasta.Value, FechaDesdeMinima)
 
         ' Each run replaces the grid's data source with the table returned by MntoOT.ConsultaDCA.
-        Me.Grid.DataSource = ExpertisApp.ExecuteTask(Of MntoOT.DatosConsultaDCA, DataTable)(AddressOf MntoOT.ConsultaDCA, oDatos)
+        Me.Grid.DataSource = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Mnto.MntoOT.DatosConsultaDCA, DataTable)(AddressOf Cyrinex.Expertis.Business.Mnto.MntoOT.ConsultaDCA, oDatos)
     End Sub
 
 #End Region

@@ -61,13 +61,13 @@ Public Class CIOTCierre
 
     Protected Overridable Sub CambiarEstadoCerrado()
         If ExistenLineasSeleccionadas(Me.Grid) Then
-            Dim oDatos As MntoOT.DatosCerrarOT = New MntoOT.DatosCerrarOT
+            Dim oDatos As Cyrinex.Expertis.Business.Mnto.MntoOT.DatosCerrarOT = New Cyrinex.Expertis.Business.Mnto.MntoOT.DatosCerrarOT
             ' An empty closing date falls back to today, with the time part dropped.
             oDatos.FechaCierre = CDate(Nz(Me.ClbFechaCierre.Value, Date.Today.Date))
             oDatos.Dt = Me.Grid.CheckedRecords
             Try
                 Me.Cursor = Cursors.WaitCursor
-                ExpertisApp.ExecuteTask(Of MntoOT.DatosCerrarOT)(AddressOf MntoOT.CerrarOT, oDatos)
+                ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Mnto.MntoOT.DatosCerrarOT)(AddressOf Cyrinex.Expertis.Business.Mnto.MntoOT.CerrarOT, oDatos)
                 ExpertisApp.GenerateMessage("Proceso finalizado correctamente.")
             Catch ex As Exception
                 ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -76,7 +76,7 @@ Public Class CIOTGastosPeriodoAgrupada
 
     Private Sub CIActivoHora_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
 
-        Dim datosConsulta As New MntoOT.DatosConsultaGastosPeriodoAgrupada
+        Dim datosConsulta As New Cyrinex.Expertis.Business.Mnto.MntoOT.DatosConsultaGastosPeriodoAgrupada
         ' The order filter takes the selected ID from Value, with -1 meaning no order. The other
         ' lookups send their displayed Text, with an empty string meaning no filter.
         datosConsulta.IDOT = Nz(Me.AdvNROT.Value, -1)
@@ -126,7 +126,7 @@ Public Class CIOTGastosPeriodoAgrupada
         If Length(Me.ClbFechaCierreHasta.Value) Then datosConsulta.FCierreHasta = CDate(Me.ClbFechaCierreHasta.Value).ToString("yyyyMMdd")
 
         ' Totals are summed in QueryExecuted from the grid filled here.
-        Me.Grid.DataSource = ExpertisApp.ExecuteTask(Of MntoOT.DatosConsultaGastosPeriodoAgrupada, DataTable)(AddressOf MntoOT.ConsultaGastosPeriodoAgrupada, datosConsulta)
+        Me.Grid.DataSource = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Mnto.MntoOT.DatosConsultaGastosPeriodoAgrupada, DataTable)(AddressOf Cyrinex.Expertis.Business.Mnto.MntoOT.ConsultaGastosPeriodoAgrupada, datosConsulta)
 
 
     End Sub

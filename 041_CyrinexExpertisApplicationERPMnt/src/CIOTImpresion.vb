@@ -94,7 +94,7 @@ Partial Public Class CIOTImpresion
                 ' Marks every checked order printed and builds its corrective or preventive
                 ' report. This runs before the print question, so answering No still leaves the
                 ' orders released.
-                ExpertisApp.ExecuteTask(Of DataTable)(AddressOf MntoOT.ImprimirOT, Grid.CheckedRecords)
+                ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Cyrinex.Expertis.Business.Mnto.MntoOT.ImprimirOT, Grid.CheckedRecords)
                 Me.Cursor = Cursors.Default
                 msgResult = ExpertisApp.GenerateMessage("¿Desea imprimir las OTs seleccionadas?.", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 

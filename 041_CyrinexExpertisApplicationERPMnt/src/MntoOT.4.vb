@@ -146,11 +146,11 @@ Partial Public Class MntoOT
 
         ' This selection only checks that some material line has EstadoStock 0 or empty. The
         ' task itself does not receive these rows.
+        Dim fEstado As New Filter(FilterUnionOperator.Or)
+        fEstado.Add(New NumberFilterItem("EstadoStock", 0))
+        fEstado.Add(New IsNullFilterItem("EstadoStock"))
         Dim aryMateriales() As DataRow = DirectCast(GridMaterialesCtrl.DataSource, DataTable) _
-           .Select(New Filter(FilterUnionOperator.Or) _
-               .Add(New NumberFilterItem("EstadoStock", 0)) _
-               .Add(New IsNullFilterItem("EstadoStock")) _
-          .Compose(New AdoFilterComposer))
+           .Select(fEstado.Compose(New AdoFilterComposer))
 
         If aryMateriales Is Nothing OrElse aryMateriales.Length = 0 Then
             ExpertisApp.GenerateMessage("No hay líneas para actualizar.")

@@ -804,11 +804,11 @@ Public Class MntoPartesTrabajo
                     If Length(Me.GrdModBodega.GetValue("IDHora")) > 0 Then
                         ' The price depends on category, hour, date and worker, and it overwrites
                         ' Tasa each time one of the watched cells changes.
-                        Dim oDatosPrecioHoraCatOper As New Lornezo.Business.General.HoraCategoria.DatosPrecioHoraCatOper(CStr(Me.GrdModBodega.GetValue("IDCategoria")), _
+                        Dim oDatosPrecioHoraCatOper As New HoraCategoria.DatosPrecioHoraCatOper(CStr(Me.GrdModBodega.GetValue("IDCategoria")), _
                             CStr(Me.GrdModBodega.GetValue("IDHora")), _
                             CDate(Me.GrdModBodega.GetValue("Fecha")), _
                             CStr(Me.GrdModBodega.GetValue("IDOperario")))
-                        Dim dblPrecioHora As Double = ExpertisApp.ExecuteTask(Of Lornezo.Business.General.HoraCategoria.DatosPrecioHoraCatOper, Double)(AddressOf HoraCategoria.ObtenerPrecioHora, oDatosPrecioHoraCatOper)
+                        Dim dblPrecioHora As Double = ExpertisApp.ExecuteTask(Of HoraCategoria.DatosPrecioHoraCatOper, Double)(AddressOf HoraCategoria.ObtenerPrecioHora, oDatosPrecioHoraCatOper)
                         Me.GrdModBodega.SetValue("Tasa", dblPrecioHora)
                     End If
                 End If

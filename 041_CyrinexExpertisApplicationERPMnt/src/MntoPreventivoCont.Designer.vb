@@ -61,7 +61,7 @@ Partial Class MntoPreventivoCont
     Me.ClientSize = New System.Drawing.Size(752, 357)
     Me.EntityName = "PreventivoContador"
     Me.Name = "MntoPreventivoCont"
-    Me.EntityName = "IDContadorPrev"
+    Me.Grid.PrimaryDataFields = "IDContadorPrev"
     Me.ViewName = "tbPreventivoContador"
     CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
     CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()

@@ -48,14 +48,14 @@ Partial Class MntoPuntoAveria
         '
         'Grid
         '
-        ASSelectedColumn1.CaptionAs = "DescClaseActivo"
-        ASSelectedColumn1.Column = "DescClaseActivo"
+        ASSelectedColumn1.GridColumn = "DescClaseActivo"
+        ASSelectedColumn1.SelectedColumn = "DescClaseActivo"
         ASSelectedColumnArray1(0) = ASSelectedColumn1
-        AdvSearchColumn1.AliasAs = "IDClaseActivo"
-        AdvSearchColumn1.ColumnsSelected = New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(ASSelectedColumnArray1)
-        AdvSearchColumn1.FieldAs = "IDClaseActivo"
-        AdvSearchColumn1.FieldSearch = "IDClaseActivo"
-        AdvSearchColumn1.TableSearch = "MntoClaseActivo"
+        AdvSearchColumn1.Key = "IDClaseActivo"
+        AdvSearchColumn1.SelectedColumns = New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(ASSelectedColumnArray1)
+        AdvSearchColumn1.Key = "IDClaseActivo"
+        AdvSearchColumn1.SelectedField = "IDClaseActivo"
+        AdvSearchColumn1.EntityName = "MntoClaseActivo"
         Me.Grid.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {AdvSearchColumn1})
         Me.Grid.ColumnAutoResize = False
         Me.Grid.DataSource = Nothing

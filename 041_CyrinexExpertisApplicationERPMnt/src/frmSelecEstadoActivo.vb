@@ -52,7 +52,7 @@ Partial Public Class frmSelecEstadoActivo
         Dim rows() As DataRow
         Dim o As New Cyrinex.Expertis.Business.Mnto.MntoEstadoActivo
 
-        dt = o.Filter(Nothing, Nothing, Nothing)
+        dt = o.Filter()
 
         CmbEstados.DataSource = dt
 

@@ -470,6 +470,7 @@ Partial Class CIFacturacion
         Me.nxtTotalMarcado.Name = "nxtTotalMarcado"
         Me.nxtTotalMarcado.Size = New System.Drawing.Size(101, 21)
         Me.nxtTotalMarcado.TabIndex = 17
+        Me.nxtTotalMarcado.Value = 0
         '
         'nxtTotal
         '

@@ -150,7 +150,7 @@ Public MustInherit Class EvaluadorPlantilla
             ' With no parameters supplied, every parameter row is loaded with no filter.
             If DataTableParametros Is Nothing OrElse DataTableParametros.Rows.Count = 0 Then
                 Dim fParameters As New FicheroParametros
-                DataTableParametros = fParameters.Filter(Nothing, Nothing, Nothing)
+                DataTableParametros = fParameters.Filter()
             End If
 
             If Not IsNothing(MDvImportesEspeciales) AndAlso MDvImportesEspeciales.Count > 0 Then
@@ -254,7 +254,7 @@ Public MustInherit Class EvaluadorPlantilla
 
             If DataTableParametros Is Nothing OrElse DataTableParametros.Rows.Count = 0 Then
                 Dim fParameters As New FicheroParametros
-                DataTableParametros = fParameters.Filter(Nothing, Nothing, Nothing)
+                DataTableParametros = fParameters.Filter()
             End If
 
             If Not IsNothing(MDvImportesEspeciales) AndAlso MDvImportesEspeciales.Count > 0 Then
@@ -595,7 +595,7 @@ Public MustInherit Class EvaluadorPlantilla
 
         ' Parameters are reread here rather than taken from DataTableParametros. A null
         ' TipoMoneda and an empty table both fall back to "E".
-        Dim dtParams As DataTable = (New FicheroParametros()).Filter(Nothing, Nothing, Nothing)
+        Dim dtParams As DataTable = (New FicheroParametros()).Filter()
         If dtParams.Rows.Count > 0 Then
             strRes &= CStr(Nz(dtParams.Rows(0).Item("TipoMoneda"), "E"))
         Else

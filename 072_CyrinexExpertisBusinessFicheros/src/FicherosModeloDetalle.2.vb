@@ -22,6 +22,7 @@ Partial Public Class FicherosModeloDetalle
         Dim dtModeloDetalle As DataTable = data.DtDatos.Clone
         ' The clone has no rows yet, which is what allows changing the column type. With
         ' Pagina as Int32, the filters compare it as a number and page 10 sorts after page 2.
+        dtModeloDetalle.Columns("Pagina").MaxLength = -1
         dtModeloDetalle.Columns("Pagina").DataType = GetType(System.Int32)
 
         'Tratamos los bucles

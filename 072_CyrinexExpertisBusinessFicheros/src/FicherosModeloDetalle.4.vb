@@ -63,7 +63,7 @@ Partial Public Class FicherosModeloDetalle
                             ' Brace tokens read their value from the first row of the stored
                             ' parameters, so that table needs at least one row. The table is
                             ' reloaded for each brace token.
-                            Dim dtParametro As DataTable = New FicheroParametros().Filter(Nothing, Nothing, Nothing)
+                            Dim dtParametro As DataTable = New FicheroParametros().Filter()
                             Dim ParamColumna As String = strTipoParam.Trim.Substring(1, strTipoParam.Length - 1)
                             Dim dbParam As System.Data.Common.DbParameter = dbCmd.CreateParameter
                             dbCmd.Parameters.Add(dbParam)
@@ -104,7 +104,7 @@ Partial Public Class FicherosModeloDetalle
                                     FilParam.Add("Periodo", FilterOperator.Equal, RtReq.Periodo)
                             End Select
                         ElseIf Trim(strTipoParam).IndexOf("{") <> -1 Then
-                            Dim dtParametro As DataTable = New FicheroParametros().Filter(Nothing, Nothing, Nothing)
+                            Dim dtParametro As DataTable = New FicheroParametros().Filter()
                             Dim ParamColumna As String = strTipoParam.Substring(1, strTipoParam.Length - 1)
                             FilParam.Add(ParamColumna, FilterOperator.Equal, dtParametro.Rows(0).Item(ParamColumna))
                         End If

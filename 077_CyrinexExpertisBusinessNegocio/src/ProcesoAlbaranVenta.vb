@@ -91,6 +91,8 @@ Public Enum EstadoStock
     PdteActualizarStock = NoActualizado
     ''' <summary>The purchase note stock update's (111) name for a line still to update.</summary>
     SinActualizar = NoActualizado
+    ''' <summary>The sales note stock update's (001) name for a line still to update.</summary>
+    Definitivo = NoActualizado
     UbicacionNegativa = 4
     Correcto = Actualizado
     ''' <summary>The maintenance material lines' names (041): stock moved out (sold) and returned, as enumavlEstadoStock.</summary>

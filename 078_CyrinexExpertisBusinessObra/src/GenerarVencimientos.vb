@@ -86,7 +86,7 @@ Public Class GenerarVencimientos
             ' Only the first row's IDTipoLocal is deleted, so every cadence row is expected to
             ' belong to that same unit type.
             ProcessServer.ExecuteTask(Of Int32)(AddressOf DeleteVencimientosModelo, CInt(data.Cadencia.Rows(0).Item("IDTipoLocal")), services)
-            Dim PctIva As Double = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, data.IDTipoIVA, services)
+            Dim PctIva As Double = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, data.IDTipoIVA, services) / 100
             Dim PRM As ParametroObra = services.GetService(Of ParametroObra)()
             Dim ArticuloFacturacion As String = PRM.ArticuloFacturacionProyectos
             Dim Vto As New ObraPromoTipoLocalVencimiento
@@ -176,7 +176,7 @@ Public Class GenerarVencimientos
             ' The default bank found here is written back into data, so the caller sees it
             ' after the call.
             If Length(data.IDCliente) > 0 AndAlso data.IDClienteBanco = 0 Then data.IDClienteBanco = ProcessServer.ExecuteTask(Of String, Int32)(AddressOf ClienteBanco.GetBancoPredeterminado, data.IDCliente, services)
-            Dim PctIva As Double = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, data.IDTipoIVA, services)
+            Dim PctIva As Double = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, data.IDTipoIVA, services) / 100
             Dim PRM As ParametroObra = services.GetService(Of ParametroObra)()
             Dim ArticuloFacturacion As String = PRM.ArticuloFacturacionProyectos
             Dim vto As New ObraPromoLocalVencimiento
@@ -309,7 +309,7 @@ Public Class GenerarVencimientos
     Public Shared Sub GenerarAnulacionVencimientos(ByVal data As datosAnulacionVtos, ByVal services As ServiceProvider)
         If Not IsNothing(data.Cadencia) AndAlso data.Cadencia.Rows.Count > 0 Then
             If Length(data.IDCliente) > 0 AndAlso data.IDClienteBanco = 0 Then data.IDClienteBanco = ProcessServer.ExecuteTask(Of String, Int32)(AddressOf ClienteBanco.GetBancoPredeterminado, data.IDCliente, services)
-            Dim PctIva As Double = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, data.IDTipoIVA, services)
+            Dim PctIva As Double = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, data.IDTipoIVA, services) / 100
             Dim PRM As ParametroObra = services.GetService(Of ParametroObra)()
             Dim ArticuloFacturacion As String = PRM.ArticuloFacturacionProyectos
             Dim vto As New ObraPromoLocalVencimiento

@@ -62,7 +62,9 @@ namespace Cyrinex.Expertis.Engine
         // The till (019): the record shown, read again.
         SameRecord = GoRecord,
         // The purchase order screen (046): the current record read again, and the records of a filter.
-        RefreshLast = Refresh, gotoWithFilter = All
+        RefreshLast = Refresh, gotoWithFilter = All,
+        // The collection and payment split dialog (103 frmDesglose): the view's structure, no rows.
+        SelectForView = SchemaOnly
 			}
 			#endregion
 }

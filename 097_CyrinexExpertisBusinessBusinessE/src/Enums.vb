@@ -1406,6 +1406,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         StockEntregado = avlActualizado
         ' The purchase delivery note stock update's (111) name for a line not yet in stock.
         SinActualizar = avlNoActualizado
+        ' The sales delivery note stock update's (001) name for a line whose stock is still to update.
+        Definitivo = avlNoActualizado
         ' The POS: a line posted, one to post, one whose location went negative, a returned
         ' (cancelled) line; the pending transfers' firm (posted) and forecast (unposted) stock.
         Actualizado = avlActualizado

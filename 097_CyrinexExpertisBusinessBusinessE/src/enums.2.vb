@@ -462,6 +462,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         DefinicionAtributoXML
         BucleXMLInfinito
         EncodingXML
+        ' The file models' row types (072 Ficheros) follow from 30 on, in this order; the seeded
+        ' layouts store them by number (Contenido 52, Tabla 82, ValorBaseDatos 105).
         Alineacion
         BalContAnterior
         Bloque

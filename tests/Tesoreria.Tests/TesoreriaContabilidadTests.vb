@@ -45,6 +45,15 @@
         Assert.AreEqual(350.0, CDbl(fila("SaldoCartera")), 0.001)
     End Sub
 
+    <Test()> Public Sub TesContaMuestraElSaldoContableComoDebeMenosHaber()
+        ' This year's ledger of the supplier's account: 100 on its debit, 450 on its credit; the
+        ' balance is debit minus credit (-350), shown with the supplier's sign, and meets the portfolio.
+        Dim fila As DataRowView = Consultar("CONSALDOP", "FwIProveedor", "TESPRV")
+        Assert.AreEqual(350.0, CDbl(fila("SaldoContable")), 0.001)
+        Assert.AreEqual(350.0, CDbl(fila("TotalContabilidad")), 0.001)
+        Assert.AreEqual(0.0, CDbl(fila("DiferenciaCarteraConta")), 0.001)
+    End Sub
+
     <Test()> Public Sub TesContaFechaComparaLaCarteraAUnaFecha()
         ' It also queries as it opens, before a date is given: it asks for the date.
         Dim form As CIMnto = Nothing
@@ -91,6 +100,29 @@
         fp.Add(New StringFilterItem("IDProveedor", "TESPRV"))
         datos = New DiarioContable.DataSaldoCartera(enumOrigenDetalle.Libro, enumBoolean.NoInicializado, fp)
         Assert.AreEqual(350.0, CDbl(ExpertisApp.ExecuteTask(Of DiarioContable.DataSaldoCartera, DataTable)(AddressOf DiarioContable.SaldoCartera, datos).Rows(0)("ImpVencimientoA")), 0.001)
+    End Sub
+
+    <Test()> Public Sub SaldoLeasingComparaLasCuotasPendientesConLaDeuda()
+        ' Like the other comparisons it queries as it opens, before its year is filled in. At
+        ' today's date the three instalments (1200) are pending, and the debt accounts hold this
+        ' year's entries (their sums of ImpApunteA).
+        Dim form As CIMnto = Nothing
+        Dim textos As List(Of String) = Ayudas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("CISALDOLEASING"), CIMnto), DialogResult.OK)
+        Assert.AreEqual(New String() {"Para poder filtrar debe introducir un Ejercicio Contable."}, textos.ToArray())
+        ' The year typed as a user does (the box finds it).
+        Ayudas.Control(Of AdvSearch)(form, "AdvEjercicio").Text = CStr(Today.Year)
+        Ayudas.Valor(form, "ClbFecha", Today)
+        ' The difference bounds given (the rows between them are kept).
+        Ayudas.Valor(form, "NtbDiferenciaMayor", 0)
+        Ayudas.Valor(form, "NtbDiferenciaMenor", 5000)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Dim vista As DataView = DirectCast(form.Grid.DataSource, DataView)
+        Assert.AreEqual(1, vista.Count)
+        Assert.AreEqual("INM01", vista(0)("IDInmovilizado"))
+        Assert.AreEqual(1200.0, CDbl(vista(0)("SaldoCartera")), 0.001)
+        Assert.AreEqual(-800.0, CDbl(vista(0)("DeudaCorto")), 0.001)
+        Assert.AreEqual(-400.0, CDbl(vista(0)("DeudaLargo")), 0.001)
+        Assert.AreEqual(1200.0 - -1200.0, CDbl(vista(0)("Diferencia")), 0.001)
     End Sub
 
 End Class

@@ -19,14 +19,15 @@ CREATE OR REPLACE VIEW "vCTLCIIVACompra" AS
            c."Situacion", c."IDClaveRegimenEspecial", c."IDClaveTipoFactura",
            COALESCE(b."BaseImponibleA", 0) AS "BaseImponibleA", COALESCE(b."ImpIvaA", 0) AS "ImpIvaA",
            COALESCE(b."ImpREA", 0) AS "ImpREA", COALESCE(b."ImpSinRepercutirA", 0) AS "ImpSinRepercutirA",
-           COALESCE(b."ImpIntrastatA", 0) AS "ImpIntrastatA"
+           COALESCE(b."ImpIntrastatA", 0) AS "ImpIntrastatA", k."IdProcess"
       FROM "tbFacturaCompraCabecera" c
       LEFT JOIN "tbMaestroProveedor" v ON v."IDProveedor" = c."IDProveedor"
       LEFT JOIN "tbMaestroPais" p ON p."IDPais" = v."IDPais"
       LEFT JOIN (SELECT "IDFactura", SUM("BaseImponibleA") AS "BaseImponibleA", SUM("ImpIvaA") AS "ImpIvaA",
                         SUM("ImpREA") AS "ImpREA", SUM("ImpSinRepercutirA") AS "ImpSinRepercutirA",
                         SUM("ImpIntrastatA") AS "ImpIntrastatA"
-                   FROM "tbFacturaCompraBaseImponible" GROUP BY "IDFactura") b ON b."IDFactura" = c."IDFactura";
+                   FROM "tbFacturaCompraBaseImponible" GROUP BY "IDFactura") b ON b."IDFactura" = c."IDFactura"
+      LEFT JOIN "xNumericCheck" k ON k."IdEnlace" = c."IDFactura";
 
 CREATE OR REPLACE VIEW "vCTLCIIVACompraBasesImponibles" AS
     SELECT CAST(c."IDFactura" AS varchar) || '-' || bi."IDTipoIva" AS "IDBaseImponible",

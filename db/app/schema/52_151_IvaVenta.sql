@@ -18,13 +18,14 @@ CREATE OR REPLACE VIEW "vCtlCIIvaVenta" AS
            c."IDFacturaRectificada", COALESCE(c."EnviarSII", true) AS "EnviarSII", c."Situacion",
            c."IDClaveRegimenEspecial", c."IDClaveTipoFactura",
            COALESCE(b."BaseImponibleA", 0) AS "BaseImponibleA", COALESCE(b."ImpIvaA", 0) AS "ImpIvaA",
-           COALESCE(b."ImpREA", 0) AS "ImpREA", COALESCE(c."ImpRecFinanA", 0) AS "ImpRecFinanA"
+           COALESCE(b."ImpREA", 0) AS "ImpREA", COALESCE(c."ImpRecFinanA", 0) AS "ImpRecFinanA", k."IdProcess"
       FROM "tbFacturaVentaCabecera" c
       LEFT JOIN "tbMaestroCliente" l ON l."IDCliente" = c."IDCliente"
       LEFT JOIN "tbMaestroPais" p ON p."IDPais" = l."IDPais"
       LEFT JOIN (SELECT "IDFactura", SUM("BaseImponibleA") AS "BaseImponibleA", SUM("ImpIvaA") AS "ImpIvaA",
                         SUM("ImpREA") AS "ImpREA"
-                   FROM "tbFacturaVentaBaseImponible" GROUP BY "IDFactura") b ON b."IDFactura" = c."IDFactura";
+                   FROM "tbFacturaVentaBaseImponible" GROUP BY "IDFactura") b ON b."IDFactura" = c."IDFactura"
+      LEFT JOIN "xNumericCheck" k ON k."IdEnlace" = c."IDFactura";
 
 CREATE OR REPLACE VIEW "vCTLCIIVAVentaBasesImponibles" AS
     SELECT CAST(c."IDFactura" AS varchar) || '-' || bi."IDTipoIva" AS "IDBaseImponible",

@@ -5,3 +5,6 @@ SELECT standin.seed_program('Contabilidad', 'IVA', 'CIIVAVENTA', 'IVA Ventas',
 INSERT INTO xenumerate (nombenum, nombmiembro, valor)
 VALUES ('enumSIISituacion', 'Erroneo', 0), ('enumSIISituacion', 'Valido', 1)
 ON CONFLICT DO NOTHING;
+-- The self-billed sales invoices (CIIVAVentaAutoFactura: invoices of customers that invoice themselves).
+SELECT standin.seed_program('Contabilidad', 'IVA', 'CIIVAVAUTOFAC', 'IVA Ventas Autofacturas',
+                            'Expertis.Application.ERP.IvaVenta', 'Cyrinex.Expertis.Application.ERP.IvaVenta.CIIVAVentaAutoFactura');

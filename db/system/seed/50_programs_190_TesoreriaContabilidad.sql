@@ -12,3 +12,6 @@ SELECT standin.seed_program('Tesorería', 'Cartera y Contabilidad', 'CONSALDOFDC
                             'Expertis.Application.ERP.TesoreriaContabilidad', 'Cyrinex.Expertis.Application.ERP.TesoreriaContabilidad.TesContaFechaDesglose');
 SELECT standin.seed_program('Tesorería', 'Cartera y Contabilidad', 'CONSALDOFDP', 'Desglose de Cartera de Proveedores a Fecha',
                             'Expertis.Application.ERP.TesoreriaContabilidad', 'Cyrinex.Expertis.Application.ERP.TesoreriaContabilidad.TesContaFechaDesglose');
+-- The leasing debt against its pending instalments (CISaldoLeasing).
+SELECT standin.seed_program('Tesorería', 'Cartera y Contabilidad', 'CISALDOLEASING', 'Comparación Saldos Leasing',
+                            'Expertis.Application.ERP.TesoreriaContabilidad', 'Cyrinex.Expertis.Application.ERP.TesoreriaContabilidad.CISaldoLeasing');

@@ -1126,6 +1126,8 @@ namespace Janus.Windows.GridEX
                 if (cond.Evaluate(GetRow(i))) return MoveTo(i);
             return false;
         }
+        /// <summary>Searches a column for a value from the first row down and moves to the row found.</summary>
+        public bool Find(GridEXColumn column, ConditionOperator conditionOperator, object value1) { return Find(column, conditionOperator, value1, 0, 1); }
         public bool Find(GridEXColumn column, ConditionOperator conditionOperator, object value1, object value2, int startRow, int direction)
         {
             if (column == null) return false;

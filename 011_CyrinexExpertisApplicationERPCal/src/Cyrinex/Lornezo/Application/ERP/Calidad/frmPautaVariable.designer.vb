@@ -1,8 +1,8 @@
 Imports Cyrinex.Expertis.Application.ERP.Calidad
-Imports Cyrinex.Lornezo.Engine.UI
-Namespace Global.Cyrinex.Lornezo.Application.ERP.Calidad
+Imports Cyrinex.Expertis.Engine.UI
+Namespace Global.Cyrinex.Expertis.Application.ERP.Calidad
 Partial Class frmPautaVariable
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -15,17 +15,17 @@ Partial Class frmPautaVariable
         MyBase.Dispose(disposing)
     End Sub
 
-    Friend WithEvents CmdCancelar As Cyrinex.Lornezo.Engine.UI.Button
-    Friend WithEvents CmdAceptar As Cyrinex.Lornezo.Engine.UI.Button
-    Friend WithEvents PnlCabecera As Cyrinex.Lornezo.Engine.UI.Panel
-    Friend WithEvents LblCaracteristica As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents TxtCaracteristica As Cyrinex.Lornezo.Engine.UI.TextBox
-    Friend WithEvents GridEnsayo As Cyrinex.Lornezo.Engine.UI.Grid
-    Friend WithEvents PnlButtons As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents CmdCancelar As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents CmdAceptar As Cyrinex.Expertis.Engine.UI.Button
+    Friend WithEvents PnlCabecera As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents LblCaracteristica As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents TxtCaracteristica As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents GridEnsayo As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents PnlButtons As Cyrinex.Expertis.Engine.UI.Panel
     Friend WithEvents PnlGrid As System.Windows.Forms.Panel
-    Friend WithEvents txtEspecificacion As Cyrinex.Lornezo.Engine.UI.TextBox
+    Friend WithEvents txtEspecificacion As Cyrinex.Expertis.Engine.UI.TextBox
     Friend WithEvents ImgList As System.Windows.Forms.ImageList
-    Friend WithEvents lblEspecificacion As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblEspecificacion As Cyrinex.Expertis.Engine.UI.Label
 
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
@@ -39,16 +39,16 @@ Partial Class frmPautaVariable
         Dim GridEnsayo_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
         Dim GridEnsayo_DesignTimeLayout_Reference_0 As Janus.Windows.Common.Layouts.JanusLayoutReference = New Janus.Windows.Common.Layouts.JanusLayoutReference("GridEXLayoutData.ImageList.ImageStream")
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPautaVariable))
-        Me.PnlCabecera = New Cyrinex.Lornezo.Engine.UI.Panel
-        Me.txtEspecificacion = New Cyrinex.Lornezo.Engine.UI.TextBox
-        Me.lblEspecificacion = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.LblCaracteristica = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.TxtCaracteristica = New Cyrinex.Lornezo.Engine.UI.TextBox
-        Me.GridEnsayo = New Cyrinex.Lornezo.Engine.UI.Grid
+        Me.PnlCabecera = New Cyrinex.Expertis.Engine.UI.Panel
+        Me.txtEspecificacion = New Cyrinex.Expertis.Engine.UI.TextBox
+        Me.lblEspecificacion = New Cyrinex.Expertis.Engine.UI.Label
+        Me.LblCaracteristica = New Cyrinex.Expertis.Engine.UI.Label
+        Me.TxtCaracteristica = New Cyrinex.Expertis.Engine.UI.TextBox
+        Me.GridEnsayo = New Cyrinex.Expertis.Engine.UI.Grid
         Me.ImgList = New System.Windows.Forms.ImageList(Me.components)
-        Me.PnlButtons = New Cyrinex.Lornezo.Engine.UI.Panel
-        Me.CmdCancelar = New Cyrinex.Lornezo.Engine.UI.Button
-        Me.CmdAceptar = New Cyrinex.Lornezo.Engine.UI.Button
+        Me.PnlButtons = New Cyrinex.Expertis.Engine.UI.Panel
+        Me.CmdCancelar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.CmdAceptar = New Cyrinex.Expertis.Engine.UI.Button
         Me.PnlGrid = New System.Windows.Forms.Panel
         Me.PnlCabecera.suspendlayout()
         CType(Me.GridEnsayo, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -123,7 +123,7 @@ Partial Class frmPautaVariable
         Me.GridEnsayo.Location = New System.Drawing.Point(0, 0)
         Me.GridEnsayo.Name = "GridEnsayo"
         Me.GridEnsayo.PrimaryDataFields = Nothing
-        Me.GridEnsayo.RelationMode = Cyrinex.Lornezo.Engine.RelationMode.Nothing
+        Me.GridEnsayo.RelationMode = Cyrinex.Expertis.Engine.RelationMode.NoRelation
         Me.GridEnsayo.SecondaryDataFields = ""
         Me.GridEnsayo.Size = New System.Drawing.Size(514, 167)
         Me.GridEnsayo.TabIndex = 1

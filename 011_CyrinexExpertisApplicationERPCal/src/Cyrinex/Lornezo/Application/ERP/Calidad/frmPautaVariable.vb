@@ -9,18 +9,18 @@ Imports Cyrinex.Expertis.Application.ERP.Calidad
 
 #Region " Imports "
 
-Imports Cyrinex.Lornezo.Business.Calidad ' espacio de nombres de la capa de negocio
-Imports Cyrinex.Lornezo.Engine.BE.BusinessProcesses ' Espacio de nombres de procesos de negocio
+Imports Cyrinex.Expertis.Business.Calidad ' espacio de nombres de la capa de negocio
+Imports Cyrinex.Expertis.Engine.BE.BusinessProcesses ' Espacio de nombres de procesos de negocio
 
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.UI
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.UI
 
 #End Region
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.Calidad
+Namespace Global.Cyrinex.Expertis.Application.ERP.Calidad
 Public Class frmPautaVariable
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
 #Region " Miembros "
     Dim MStrIDCaract As String
@@ -45,12 +45,12 @@ Public Class frmPautaVariable
     Private Function GestionarRegistros(ByVal DtVCtl As DataTable) As DataTable
 
 
-        Dim Var As New Cyrinex.Lornezo.Business.Calidad.Variable
+        Dim Var As New Cyrinex.Expertis.Business.Calidad.Variable
 
         ' Default records are requested only when the guideline has no variables yet.
         If DtVCtl Is Nothing OrElse DtVCtl.Rows.Count = 0 Then
 
-            Dim DtGestionar As DataTable = LornezoApp.ExecuteTask(Of Integer, DataTable)(AddressOf PautaCalidadVariable.RegistrosPorDefecto, Me.MIntIDPauta)
+            Dim DtGestionar As DataTable = ExpertisApp.ExecuteTask(Of Integer, DataTable)(AddressOf PautaCalidadVariable.RegistrosPorDefecto, Me.MIntIDPauta)
 
         End If
         Return DtVCtl
@@ -64,11 +64,11 @@ Public Class frmPautaVariable
     Private Function GestionarRegistrosControl(ByVal IntIDPauta As Integer, ByVal IDLineaPauta As Integer) As DataTable
 
 
-        Dim Var As New Cyrinex.Lornezo.Business.Calidad.Variable
+        Dim Var As New Cyrinex.Expertis.Business.Calidad.Variable
         Dim datosRecep As New RecepcionLineaPautaVar.infoRecepDatos
         datosRecep.IDPauta = IntIDPauta
         datosRecep.IDPautaLinea = IDLineaPauta
-        Dim DtGestionar As DataTable = LornezoApp.ExecuteTask(Of RecepcionLineaPautaVar.infoRecepDatos, DataTable)(AddressOf RecepcionLineaPautaVar.RegistrosPorDefecto, datosRecep)
+        Dim DtGestionar As DataTable = ExpertisApp.ExecuteTask(Of RecepcionLineaPautaVar.infoRecepDatos, DataTable)(AddressOf RecepcionLineaPautaVar.RegistrosPorDefecto, datosRecep)
 
         Return DtGestionar
 
@@ -85,7 +85,7 @@ Public Class frmPautaVariable
         Dim FilGrid As Filter
         Dim DtGestionados As DataTable
         Dim MDatEngi As DataEngine
-        Dim datvar As Cyrinex.Lornezo.Business.Calidad.Variable
+        Dim datvar As Cyrinex.Expertis.Business.Calidad.Variable
         Dim DtVar As DataTable
 
         Me.MStrIDCaract = StrIDCaract
@@ -126,7 +126,7 @@ Public Class frmPautaVariable
 
         End If
 
-        datvar = New Cyrinex.Lornezo.Business.Calidad.Variable
+        datvar = New Cyrinex.Expertis.Business.Calidad.Variable
         Me.MDtVar = datvar.Filter()
         ' The same list bound to the drop-down is used by CellUpdated to fill DescVariable, so it
         ' must be loaded before the dialog opens.
@@ -149,11 +149,11 @@ Public Class frmPautaVariable
             Case "IDVariable"
                 ' An empty IDVariable skips the lookup, so clearing the code leaves the old
                 ' description in place.
-                If Lornezo.Engine.Global.Length(Me.GridEnsayo.GetValue("IDVariable")) > 0 Then
+                If Cyrinex.Expertis.Engine.Global.Length(Me.GridEnsayo.GetValue("IDVariable")) > 0 Then
 
                     ' Apostrophes in the id are doubled so the DataTable.Select expression stays
                     ' valid when a variable id contains a quote.
-                    Dim dr() As DataRow = Me.MDtVar.Select("IDVariable = '" & Replace(Me.GridEnsayo.GetValue("IDVariable") & String.Empty, "'", "''") & "'")
+                    Dim dr() As DataRow = Me.MDtVar.Select("IDVariable = '" & Microsoft.VisualBasic.Replace(Me.GridEnsayo.GetValue("IDVariable") & String.Empty, "'", "''") & "'")
 
                     ' With no match in the variable list, DescVariable keeps whatever it held
                     ' before.
@@ -183,7 +183,7 @@ Public Class frmPautaVariable
                             ' APERTURA DE LA HERRAMIENTA DE VALOR TEXTO
                             ' ----------------------------------------
 
-                            Dim frmValTexto As New Cyrinex.Lornezo.Application.ERP.CommonClasses.FormularioTexto
+                            Dim frmValTexto As New Cyrinex.Expertis.Application.ERP.CommonClasses.FormularioTexto
 
                             frmValTexto.Texto = Me.GridEnsayo.GetValue("Valor") & String.Empty
                             frmValTexto.SoloLectura = False

@@ -1,18 +1,18 @@
 Option Compare Text
 
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Engine.UI
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Engine.UI
 Imports System.Data
 
 
-Namespace Cyrinex.Lornezo.Application.ERP.DiarioContable
+Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 Public Class AnaliticaND
     Implements INeedData
 
 #Region "Propiedades"
 
-    Private mRD As Cyrinex.Lornezo.Engine.RelatedData
+    Private mRD As Cyrinex.Expertis.Engine.RelatedData
     Private mData As DataTable
 
 #End Region
@@ -44,7 +44,7 @@ Public Class AnaliticaND
     Public Sub BusinessCalled() Implements INeedData.BusinessCalled
     End Sub
 
-    Public ReadOnly Property BusinessRulesByDataManager() As Boolean Implements Cyrinex.Lornezo.Engine.UI.INeedData.BusinessRulesByDataManager
+    Public ReadOnly Property BusinessRulesByDataManager() As Boolean Implements Cyrinex.Expertis.Engine.UI.INeedData.BusinessRulesByDataManager
         Get
             Return True
         End Get
@@ -65,7 +65,7 @@ Public Class AnaliticaND
         End Get
     End Property
 
-    Public ReadOnly Property NeededData(Optional ByVal Action As Cyrinex.Lornezo.Engine.DataProviderActions = DataProviderActions.All) As Cyrinex.Lornezo.Engine.RelatedData Implements INeedData.NeededData
+    Default Public ReadOnly Property NeededData(ByVal Action As Cyrinex.Expertis.Engine.DataProviderActions) As Cyrinex.Expertis.Engine.RelatedData Implements INeedData.NeededData
         Get
             ' Modes other than these two leave mRD as an earlier call set it, or Nothing.
             ' UpdatedData reads mRD.EntityName, so NeededData must be read in a handled mode
@@ -96,13 +96,13 @@ Public Class AnaliticaND
         End Get
     End Property
 
-    Public Sub SetData(ByVal Action As Cyrinex.Lornezo.Engine.DataProviderActions, ByVal objData As DataTable) Implements INeedData.SetData
+    Public Sub SetData(ByVal Action As Cyrinex.Expertis.Engine.DataProviderActions, ByVal objData As DataTable) Implements INeedData.SetData
         ' Each call replaces the table held before. Action is not used, so every action stores the
         ' table the same way.
         mData = objData
     End Sub
 
-    Public ReadOnly Property UpdatedData() As Cyrinex.Lornezo.Engine.UpdatedData Implements Cyrinex.Lornezo.Engine.UI.INeedData.UpdatedData
+    Public ReadOnly Property UpdatedData() As Cyrinex.Expertis.Engine.UpdatedData Implements Cyrinex.Expertis.Engine.UI.INeedData.UpdatedData
         Get
             ' SetData must have run first, or mData is Nothing here. GetChanges keeps only added,
             ' modified or deleted rows.
@@ -120,46 +120,46 @@ Public Class AnaliticaND
         End Get
     End Property
 
-    Public Property UpdateOrder() As Integer Implements Cyrinex.Lornezo.Engine.UI.INeedData.UpdateOrder
+    Public Property UpdateOrder() As Integer Implements Cyrinex.Expertis.Engine.UI.INeedData.UpdateOrder
         Get
         End Get
         Set(ByVal Value As Integer)
         End Set
     End Property
 
-    Public Function GetCurrentID(Optional ByVal Generate As Boolean = True) As Guid Implements Cyrinex.Lornezo.Engine.UI.INeedData.GetCurrentID
+    Public Function GetCurrentID(Optional ByVal Generate As Boolean = True) As Guid Implements Cyrinex.Expertis.Engine.UI.INeedData.GetCurrentID
     End Function
 
-    Public ReadOnly Property ID() As Integer Implements Cyrinex.Lornezo.Engine.UI.INeedData.ID
+    Public ReadOnly Property ID() As Integer Implements Cyrinex.Expertis.Engine.UI.INeedData.ID
         Get
         End Get
     End Property
 
-    Public Property LinkFields() As String() Implements Cyrinex.Lornezo.Engine.UI.INeedData.LinkFields
-        Get
-        End Get
-        Set(ByVal Value As String())
-        End Set
-    End Property
-
-    Public Property ParentData() As Cyrinex.Lornezo.Engine.UI.INeedData Implements Cyrinex.Lornezo.Engine.UI.INeedData.ParentData
-        Get
-        End Get
-        Set(ByVal Value As Cyrinex.Lornezo.Engine.UI.INeedData)
-        End Set
-    End Property
-
-    Public Property ParentLinkFields() As String() Implements Cyrinex.Lornezo.Engine.UI.INeedData.ParentLinkFields
+    Public Property LinkFields() As String() Implements Cyrinex.Expertis.Engine.UI.INeedData.LinkFields
         Get
         End Get
         Set(ByVal Value As String())
         End Set
     End Property
 
-    Public Sub SetCurrentLink(ByVal ParentLinkFields() As String, ByVal LinkFields() As String, ByRef Row As System.Data.DataRow) Implements Cyrinex.Lornezo.Engine.UI.INeedData.SetCurrentLink
+    Public Property ParentData() As Cyrinex.Expertis.Engine.UI.INeedData Implements Cyrinex.Expertis.Engine.UI.INeedData.ParentData
+        Get
+        End Get
+        Set(ByVal Value As Cyrinex.Expertis.Engine.UI.INeedData)
+        End Set
+    End Property
+
+    Public Property ParentLinkFields() As String() Implements Cyrinex.Expertis.Engine.UI.INeedData.ParentLinkFields
+        Get
+        End Get
+        Set(ByVal Value As String())
+        End Set
+    End Property
+
+    Public Sub SetCurrentLink(ByVal ParentLinkFields() As String, ByVal LinkFields() As String, ByRef Row As System.Data.DataRow) Implements Cyrinex.Expertis.Engine.UI.INeedData.SetCurrentLink
     End Sub
 
-    Public Sub CancelData() Implements Cyrinex.Lornezo.Engine.UI.INeedData.CancelData
+    Public Sub CancelData() Implements Cyrinex.Expertis.Engine.UI.INeedData.CancelData
     End Sub
 
 #End Region

@@ -1,6 +1,6 @@
-Namespace Cyrinex.Lornezo.Application.ERP.DiarioContable
+Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 Partial Public Class frmPresupuestoBase
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -19,34 +19,34 @@ Partial Public Class frmPresupuestoBase
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
-    Protected Friend WithEvents Frame1 As Cyrinex.Lornezo.Engine.UI.Frame
-    Protected Friend WithEvents cmdAplicar As Cyrinex.Lornezo.Engine.UI.Button
-    Protected Friend WithEvents cmdCancelar As Cyrinex.Lornezo.Engine.UI.Button
-    Protected Friend WithEvents cmdAceptar As Cyrinex.Lornezo.Engine.UI.Button
-    Protected Friend WithEvents jngPresupuesto As Cyrinex.Lornezo.Engine.UI.Grid
-    Protected Friend WithEvents lblfwiEjercicio As Cyrinex.Lornezo.Engine.UI.Label
-    Protected Friend WithEvents fwiEjercicio As Cyrinex.Lornezo.Engine.UI.TextBox
-    Protected Friend WithEvents lblcfwiEjercicio As Cyrinex.Lornezo.Engine.UI.UnderLineLabel
+    Protected Friend WithEvents Frame1 As Cyrinex.Expertis.Engine.UI.Frame
+    Protected Friend WithEvents cmdAplicar As Cyrinex.Expertis.Engine.UI.Button
+    Protected Friend WithEvents cmdCancelar As Cyrinex.Expertis.Engine.UI.Button
+    Protected Friend WithEvents cmdAceptar As Cyrinex.Expertis.Engine.UI.Button
+    Protected Friend WithEvents jngPresupuesto As Cyrinex.Expertis.Engine.UI.Grid
+    Protected Friend WithEvents lblfwiEjercicio As Cyrinex.Expertis.Engine.UI.Label
+    Protected Friend WithEvents fwiEjercicio As Cyrinex.Expertis.Engine.UI.TextBox
+    Protected Friend WithEvents lblcfwiEjercicio As Cyrinex.Expertis.Engine.UI.UnderLineLabel
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents SubGrid As Cyrinex.Lornezo.Engine.UI.Grid
-    Protected Friend WithEvents fwiDescCentroGestion As Cyrinex.Lornezo.Engine.UI.TextBox
+    Friend WithEvents SubGrid As Cyrinex.Expertis.Engine.UI.Grid
+    Protected Friend WithEvents fwiDescCentroGestion As Cyrinex.Expertis.Engine.UI.TextBox
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPresupuestoBase))
         Dim jngPresupuesto_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
         Dim SubGrid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
-        Me.cmdAplicar = New Cyrinex.Lornezo.Engine.UI.Button
-        Me.cmdCancelar = New Cyrinex.Lornezo.Engine.UI.Button
-        Me.cmdAceptar = New Cyrinex.Lornezo.Engine.UI.Button
-        Me.jngPresupuesto = New Cyrinex.Lornezo.Engine.UI.Grid
-        Me.Frame1 = New Cyrinex.Lornezo.Engine.UI.Frame
-        Me.lblcfwiEjercicio = New Cyrinex.Lornezo.Engine.UI.UnderLineLabel
-        Me.lblfwiEjercicio = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.fwiEjercicio = New Cyrinex.Lornezo.Engine.UI.TextBox
-        Me.fwiDescCentroGestion = New Cyrinex.Lornezo.Engine.UI.TextBox
+        Me.cmdAplicar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.cmdCancelar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.cmdAceptar = New Cyrinex.Expertis.Engine.UI.Button
+        Me.jngPresupuesto = New Cyrinex.Expertis.Engine.UI.Grid
+        Me.Frame1 = New Cyrinex.Expertis.Engine.UI.Frame
+        Me.lblcfwiEjercicio = New Cyrinex.Expertis.Engine.UI.UnderLineLabel
+        Me.lblfwiEjercicio = New Cyrinex.Expertis.Engine.UI.Label
+        Me.fwiEjercicio = New Cyrinex.Expertis.Engine.UI.TextBox
+        Me.fwiDescCentroGestion = New Cyrinex.Expertis.Engine.UI.TextBox
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
-        Me.SubGrid = New Cyrinex.Lornezo.Engine.UI.Grid
+        Me.SubGrid = New Cyrinex.Expertis.Engine.UI.Grid
         CType(Me.jngPresupuesto, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Frame1.SuspendLayout()
         CType(Me.SubGrid, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -2,17 +2,17 @@ Option Compare Text
 
 #Region " Imports "
 
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.BusinessEnum
-Imports Cyrinex.Lornezo.Business.Financiero
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.UI.Resources
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Business.BusinessEnum
+Imports Cyrinex.Expertis.Business.Financiero
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.UI.Resources
 
 #End Region
 
-Namespace Cyrinex.Lornezo.Application.ERP.DiarioContable
+Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 ''' <summary>
 ''' A budget entry form for one fiscal year. Its type decides which key columns are shown, how cost
 ''' centres are entered and what counts as a duplicate line.
@@ -121,7 +121,7 @@ Public Class frmPresupuestoBase
         ' events that binding raises.
         mblnCargandoDatos = True
         Dim objParams As New PresupuestoAnaliticoCont.DataGetPresupuestos(Me.fwiEjercicio.Text, mintTipoPresupuesto, Me.EstablecerFiltroCargaGrid)
-        jngPresupuesto.DataSource = LornezoApp.ExecuteTask(Of PresupuestoAnaliticoCont.DataGetPresupuestos, DataTable)(AddressOf PresupuestoAnaliticoCont.ObtenerDataSourceDetallePresupuestos, objParams)
+        jngPresupuesto.DataSource = ExpertisApp.ExecuteTask(Of PresupuestoAnaliticoCont.DataGetPresupuestos, DataTable)(AddressOf PresupuestoAnaliticoCont.ObtenerDataSourceDetallePresupuestos, objParams)
 
         jngPresupuesto.RetrieveStructure()
 
@@ -415,19 +415,19 @@ Public Class frmPresupuestoBase
     Private Sub ValidarRegistro(ByRef blnCancel As Boolean)
         With jngPresupuesto
             If .Value(.Columns("IdEjercicio").Index) & String.Empty = String.Empty Then
-                LornezoApp.GenerateMessage("Debe seleccionar un ejercicio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                ExpertisApp.GenerateMessage("Debe seleccionar un ejercicio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 blnCancel = True
             ElseIf .Value(.Columns("IdCentroGestion").Index) & String.Empty = String.Empty Then
-                LornezoApp.GenerateMessage("El Centro de Gestión es obligatorio", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                ExpertisApp.GenerateMessage("El Centro de Gestión es obligatorio", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 blnCancel = True
             ElseIf .Value(.Columns("IdCentroCoste").Index) & String.Empty = String.Empty Then
-                LornezoApp.GenerateMessage("Debe seleccionar un Centro de Coste.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                ExpertisApp.GenerateMessage("Debe seleccionar un Centro de Coste.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 blnCancel = True
             Else
                 Select Case Me.mintTipoPresupuesto
                     Case enumTipoPresup.ByGrupo
                         If .Value(.Columns("IDAgrupacion").Index) & String.Empty = String.Empty Then
-                            LornezoApp.GenerateMessage("El Código de Agrupación es Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            ExpertisApp.GenerateMessage("El Código de Agrupación es Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             blnCancel = True
                         End If
                     Case enumTipoPresup.ByAgrupacionCentro
@@ -435,18 +435,18 @@ Public Class frmPresupuestoBase
                         ' is required: a group for ByGrupo rows, an account for any other value.
                         If .Value(.Columns("TipoPresupuesto").Index) = enumTipoPresup.ByGrupo Then
                             If .Value(.Columns("IDAgrupacion").Index) & String.Empty = String.Empty Then
-                                LornezoApp.GenerateMessage("El Código de Agrupación es Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                ExpertisApp.GenerateMessage("El Código de Agrupación es Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 blnCancel = True
                             End If
                         Else
                             If .Value(.Columns("IdCContable").Index) & String.Empty = String.Empty Then
-                                LornezoApp.GenerateMessage("La Cuenta Contable es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                ExpertisApp.GenerateMessage("La Cuenta Contable es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 blnCancel = True
                             End If
                         End If
                     Case enumTipoPresup.ByCuentaCentro
                         If .Value(.Columns("IdCContable").Index) & String.Empty = String.Empty Then
-                            LornezoApp.GenerateMessage("La Cuenta Contable es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            ExpertisApp.GenerateMessage("La Cuenta Contable es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             blnCancel = True
                         End If
                 End Select
@@ -502,11 +502,11 @@ Public Class frmPresupuestoBase
             blnRepetido = True
             Select Case mintTipoPresupuesto
                 Case enumTipoPresup.ByCuentaCentro
-                    LornezoApp.GenerateMessage("El Centro de Coste y el Centro de Gestión ya existen en el desglose", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    ExpertisApp.GenerateMessage("El Centro de Coste y el Centro de Gestión ya existen en el desglose", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Case enumTipoPresup.ByAgrupacionCentro
-                    LornezoApp.GenerateMessage("La Cuenta Contable ya esta asociada a este Centro Coste.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    ExpertisApp.GenerateMessage("La Cuenta Contable ya esta asociada a este Centro Coste.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Case enumTipoPresup.ByGrupo
-                    LornezoApp.GenerateMessage("La Agrupación ya esta asociada a este Centro Coste.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    ExpertisApp.GenerateMessage("La Agrupación ya esta asociada a este Centro Coste.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
         End If
         Return blnRepetido
@@ -756,7 +756,7 @@ Public Class frmPresupuestoBase
         End Select
         dtResult = objBizSel.SelOnPrimaryKey(Me.SubGrid.GetValue("IDAnalitica" & IntLevel))
         If dtResult.Rows.Count = 0 Then
-            LornezoApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ' A rejected code is blanked in the cell so it cannot reach CalcularIDCoste.
             Me.SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
             Return False
@@ -774,9 +774,9 @@ Public Class frmPresupuestoBase
                     If dtResult.Rows.Count = 0 Then
                         ' This unfiltered read only tells whether the view holds any combinations.
                         ' That decides between rejecting the pair and allowing it freely.
-                        dtResult = objBizFil.Filter("vFrmAnaliticaR12", , , , False, False)
+                        dtResult = objBizFil.Filter("vFrmAnaliticaR12", New Filter, , , False, False)
                         If dtResult.Rows.Count > 0 Then
-                            LornezoApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Me.SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
                             Return False
                         End If
@@ -786,9 +786,9 @@ Public Class frmPresupuestoBase
                     flt.Add("IDAnalitica3", FilterOperator.Equal, Me.SubGrid.GetValue("IDAnalitica3"))
                     dtResult = objBizFil.Filter("vFrmAnaliticaR23", flt, , , False, False)
                     If dtResult.Rows.Count = 0 Then
-                        dtResult = objBizFil.Filter("vFrmAnaliticaR23", , , , False, False)
+                        dtResult = objBizFil.Filter("vFrmAnaliticaR23", New Filter, , , False, False)
                         If dtResult.Rows.Count > 0 Then
-                            LornezoApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Me.SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
                             Return False
                         End If
@@ -798,9 +798,9 @@ Public Class frmPresupuestoBase
                     flt.Add("IDAnalitica4", FilterOperator.Equal, Me.SubGrid.GetValue("IDAnalitica4"))
                     dtResult = objBizFil.Filter("vFrmAnaliticaR34", flt, , , False, False)
                     If dtResult.Rows.Count = 0 Then
-                        dtResult = objBizFil.Filter("vFrmAnaliticaR34", , , , False, False)
+                        dtResult = objBizFil.Filter("vFrmAnaliticaR34", New Filter, , , False, False)
                         If dtResult.Rows.Count > 0 Then
-                            LornezoApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Me.SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
                             Return False
                         End If
@@ -810,9 +810,9 @@ Public Class frmPresupuestoBase
                     flt.Add("IDAnalitica5", FilterOperator.Equal, Me.SubGrid.GetValue("IDAnalitica5"))
                     dtResult = objBizFil.Filter("vFrmAnaliticaR45", flt, , , False, False)
                     If dtResult.Rows.Count = 0 Then
-                        dtResult = objBizFil.Filter("vFrmAnaliticaR45", , , , False, False)
+                        dtResult = objBizFil.Filter("vFrmAnaliticaR45", New Filter, , , False, False)
                         If dtResult.Rows.Count > 0 Then
-                            LornezoApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Me.SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
                             Return False
                         End If
@@ -988,28 +988,28 @@ Public Class frmPresupuestoBase
         e.Cancel = True
     End Sub
 
-    Private Sub sctIDAnalitica1_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica1.SelectionChanged
+    Private Sub sctIDAnalitica1_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica1.SelectionChanged
         ' Only the first selected row is used.
         Me.SubGrid.SetValue("IDAnalitica1", e.Selected.Rows(0).Item("IDAnalitica1"))
     End Sub
 
-    Private Sub sctIDAnalitica2_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica2.SelectionChanged
+    Private Sub sctIDAnalitica2_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica2.SelectionChanged
         Me.SubGrid.SetValue("IDAnalitica2", e.Selected.Rows(0).Item("IDAnalitica2"))
     End Sub
 
-    Private Sub sctIDAnalitica3_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica3.SelectionChanged
+    Private Sub sctIDAnalitica3_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica3.SelectionChanged
         Me.SubGrid.SetValue("IDAnalitica3", e.Selected.Rows(0).Item("IDAnalitica3"))
     End Sub
 
-    Private Sub sctIDAnalitica4_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica4.SelectionChanged
+    Private Sub sctIDAnalitica4_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica4.SelectionChanged
         Me.SubGrid.SetValue("IDAnalitica4", e.Selected.Rows(0).Item("IDAnalitica4"))
     End Sub
 
-    Private Sub sctIDAnalitica5_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica5.SelectionChanged
+    Private Sub sctIDAnalitica5_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles sctIDAnalitica5.SelectionChanged
         Me.SubGrid.SetValue("IDAnalitica5", e.Selected.Rows(0).Item("IDAnalitica5"))
     End Sub
 
-    Private Sub sctIDAnalitica2_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica2.SetPredefinedFilter
+    Private Sub sctIDAnalitica2_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica2.SetPredefinedFilter
         ' The picker is limited to children of the chosen parent only when it was switched to the
         ' combination entity. Option Compare Text makes the name comparison case-insensitive.
         If sctIDAnalitica2.EntityName = GetType(AnaliticaR12).Name Then
@@ -1019,7 +1019,7 @@ Public Class frmPresupuestoBase
         End If
     End Sub
 
-    Private Sub sctIDAnalitica3_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica3.SetPredefinedFilter
+    Private Sub sctIDAnalitica3_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica3.SetPredefinedFilter
         If sctIDAnalitica3.EntityName = GetType(AnaliticaR23).Name Then
             If [Global].Length(Me.SubGrid.GetValue("IDAnalitica2")) > 0 Then
                 e.Filter.Add("IDAnalitica2", FilterOperator.Equal, Me.SubGrid.GetValue("IDAnalitica2"))
@@ -1027,7 +1027,7 @@ Public Class frmPresupuestoBase
         End If
     End Sub
 
-    Private Sub sctIDAnalitica4_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica4.SetPredefinedFilter
+    Private Sub sctIDAnalitica4_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica4.SetPredefinedFilter
         If sctIDAnalitica4.EntityName = GetType(AnaliticaR34).Name Then
             If [Global].Length(Me.SubGrid.GetValue("IDAnalitica3")) > 0 Then
                 e.Filter.Add("IDAnalitica3", FilterOperator.Equal, Me.SubGrid.GetValue("IDAnalitica3"))
@@ -1035,7 +1035,7 @@ Public Class frmPresupuestoBase
         End If
     End Sub
 
-    Private Sub sctIDAnalitica5_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica5.SetPredefinedFilter
+    Private Sub sctIDAnalitica5_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles sctIDAnalitica5.SetPredefinedFilter
         If sctIDAnalitica5.EntityName = GetType(AnaliticaR45).Name Then
             If [Global].Length(Me.SubGrid.GetValue("IDAnalitica4")) > 0 Then
                 e.Filter.Add("IDAnalitica4", FilterOperator.Equal, Me.SubGrid.GetValue("IDAnalitica4"))

@@ -1,0 +1,225 @@
+-- 011 Calidad: what the quality screens read and keep besides 067 Calidad's tables
+-- (db/app/schema/50_067_Calidad.sql): the follow-up of the supplier and internal incidents (who
+-- is responsible, the operator, the rejection cause, the corrective action, the decision, the
+-- documentation asked of the supplier, the replacement and pick-up dates, the closing and its
+-- text), and the views of the incident screens and queries.
+ALTER TABLE "tbIncidenciaProveedor"
+    ADD COLUMN IF NOT EXISTS "Cerrada" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "TextoCierre" varchar(1000),
+    ADD COLUMN IF NOT EXISTS "IDCausaRechazo" varchar(10),
+    ADD COLUMN IF NOT EXISTS "IDOperario" varchar(10),
+    ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(10),
+    ADD COLUMN IF NOT EXISTS "IDAccionCorrectora" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IncluirDocumentacion" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "FechaEntregaDocumentacion" timestamp,
+    ADD COLUMN IF NOT EXISTS "FechaRealDocumentacion" timestamp,
+    ADD COLUMN IF NOT EXISTS "IDDecision" varchar(10),
+    ADD COLUMN IF NOT EXISTS "IDFormaEnvio" varchar(10),
+    ADD COLUMN IF NOT EXISTS "FechaAvisoProveedor" timestamp,
+    ADD COLUMN IF NOT EXISTS "FechaReposicion" timestamp,
+    ADD COLUMN IF NOT EXISTS "FechaRecogida" timestamp,
+    ADD COLUMN IF NOT EXISTS "FechaReal" timestamp,
+    ADD COLUMN IF NOT EXISTS "DecisionCompras" varchar(1000),
+    ADD COLUMN IF NOT EXISTS "FechaCierreEconomico" timestamp,
+    ADD COLUMN IF NOT EXISTS "TextoRecuperacion" varchar(1000);
+
+ALTER TABLE "tbIncidenciaInterna"
+    ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(10),
+    ADD COLUMN IF NOT EXISTS "ControladoCalidad" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "ControladoAdmon" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "IDCausaRechazo" varchar(10),
+    ADD COLUMN IF NOT EXISTS "Ubicacion" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IDOperario" varchar(10),
+    ADD COLUMN IF NOT EXISTS "IDAlbaranDevolucion" integer,
+    ADD COLUMN IF NOT EXISTS "Cerrada" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "TextoCierre" varchar(1000),
+    ADD COLUMN IF NOT EXISTS "IDIncidenciaProveedor" varchar(25),
+    ADD COLUMN IF NOT EXISTS "FechaCierre" timestamp,
+    ADD COLUMN IF NOT EXISTS "TextoRecuperacion" varchar(1000),
+    ADD COLUMN IF NOT EXISTS "IDAlbaran" integer,
+    ADD COLUMN IF NOT EXISTS "IDLineaAlbaran" integer,
+    ADD COLUMN IF NOT EXISTS "IDCliente" varchar(25),
+    ADD COLUMN IF NOT EXISTS "SuReclamacion" varchar(100);
+
+-- The incident screens: the incident with its supplier's and article's descriptions.
+CREATE VIEW "frmMntoIncidenciaProveedor" AS
+  SELECT i.*, p."DescProveedor", a."DescArticulo"
+    FROM "tbIncidenciaProveedor" i
+    LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = i."IDProveedor"
+    LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
+CREATE VIEW "frmMntoIncidenciaInterna" AS
+  SELECT i.*, a."DescArticulo"
+    FROM "tbIncidenciaInterna" i LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
+CREATE VIEW "vFrmIncidenciaProveedorAccion" AS SELECT t.* FROM "tbIncidenciaProveedorAccion" t;
+
+-- The incident queries.
+CREATE VIEW "VfrmCIIncidenciasProveedor" AS SELECT * FROM "frmMntoIncidenciaProveedor";
+CREATE VIEW "vfrmCIIncidenciasInternas" AS SELECT * FROM "frmMntoIncidenciaInterna";
+
+-- The incidents' actions with their incident's date, article and supplier.
+CREATE VIEW "vCTLCIACProveedor" AS
+  SELECT t.*, i."FechaIncidencia", i."IDProveedor", i."DescProveedor", i."IDArticulo", i."DescArticulo", i."Cerrada"
+    FROM "tbIncidenciaProveedorAccion" t JOIN "frmMntoIncidenciaProveedor" i ON i."IDIncidencia" = t."IDIncidencia";
+CREATE VIEW "vCTLCIACInterna" AS
+  SELECT t.*, i."FechaIncidencia", i."IDArticulo", i."DescArticulo", i."Cerrada"
+    FROM "tbIncidenciaInternaAccion" t JOIN "frmMntoIncidenciaInterna" i ON i."IDIncidencia" = t."IDIncidencia";
+
+-- The delivery note lines the incidents are about, as their lookups list them: the purchase note's
+-- lines (with their supplier and date) and the sales note's lines (with their customer and date).
+CREATE VIEW "advAlbaranCompraLinea" AS
+  SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDProveedor", l."IDArticulo", l."DescArticulo",
+         l."IDAlmacen", l."QServida"
+    FROM "tbAlbaranCompraLinea" l JOIN "tbAlbaranCompraCabecera" c ON c."IDAlbaran" = l."IDAlbaran";
+CREATE VIEW "advAlbaranVentaLinea" AS
+  SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCliente", l."IDArticulo", l."DescArticulo",
+         l."IDAlmacen", l."QServida"
+    FROM "tbAlbaranVentaLinea" l JOIN "tbAlbaranVentaCabecera" c ON c."IDAlbaran" = l."IDAlbaran";
+
+-- The supplier audits screen's grid: the supplier's audits.
+CREATE VIEW "vfrmProveedorAuditoria" AS SELECT t.* FROM "tbProveedorAuditoria" t;
+
+-- The internal non-conformity's protocol lines, and its follow-up: the production controls of its
+-- order.
+CREATE VIEW "vFrmIncidenciaInternaProtocolo" AS SELECT t.* FROM "tbIncidenciaInternaProtocolo" t;
+CREATE VIEW "vFrmIncidenciaInternaSeguimiento" AS
+  SELECT o.*, i."IDIncidencia" FROM "tbOFControl" o JOIN "tbIncidenciaInterna" i ON i."IDOrden" = o."IDOrden";
+
+-- The causes of rejection of pieces (entity CausaRechazo of 077), which the incidents name.
+CREATE TABLE IF NOT EXISTS "tbMaestroCausaRechazo" (
+    "IDCausaRechazo" varchar(10) NOT NULL PRIMARY KEY,
+    "DescCausaRechazo" varchar(100),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(50)
+);
+
+-- The rating criteria's weighting factor.
+ALTER TABLE "tbMaestroCriterioValoracion" ADD COLUMN IF NOT EXISTS "FactorAPonderar" double precision DEFAULT 0;
+
+-- The inspection plans screen: an article's plan lines, the revision levels of its plans (with who
+-- is responsible for each) and of the article.
+ALTER TABLE "tbPautaCalidadNivel" ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(25);
+CREATE VIEW "vFrmPautaCalidad" AS SELECT t.* FROM "tbPautaCalidad" t;
+CREATE VIEW "vFrmPautaCalidadNivel" AS SELECT t.* FROM "tbPautaCalidadNivel" t;
+CREATE VIEW "vFrmArticuloNivel" AS SELECT t.* FROM "tbArticuloNivelRevision" t;
+
+-- An article's references: its suppliers' (reception plans) and its customers' (process and final
+-- control plans), one row each.
+CREATE VIEW "vFrmArticuloReferencia" AS
+  SELECT ap."IDArticulo", ap."IDProveedor", p."DescProveedor", ap."RefProveedor",
+         CAST(NULL AS varchar(25)) AS "IDCliente", CAST(NULL AS varchar(300)) AS "DescCliente", CAST(NULL AS varchar(50)) AS "RefCliente"
+    FROM "tbArticuloProveedor" ap LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = ap."IDProveedor"
+  UNION ALL
+  SELECT ac."IDArticulo", NULL, NULL, NULL, ac."IDCliente", c."DescCliente", ac."RefCliente"
+    FROM "tbArticuloCliente" ac LEFT JOIN "tbMaestroCliente" c ON c."IDCliente" = ac."IDCliente";
+
+-- The suppliers' quality certificate (CICCProveedor: the standard it is certified in, the
+-- certificate, its validity and whether the supplier is approved) and the articles a supplier
+-- delivers with a quality certificate or under quality control (CICCArticuloProveedor).
+ALTER TABLE "tbMaestroProveedor"
+    ADD COLUMN IF NOT EXISTS "IDReferencial" varchar(25),
+    ADD COLUMN IF NOT EXISTS "NCertificado" varchar(300),
+    ADD COLUMN IF NOT EXISTS "FechaValidezHomologacion" timestamp,
+    ADD COLUMN IF NOT EXISTS "Homologable" boolean DEFAULT false;
+ALTER TABLE "tbArticuloProveedor"
+    ADD COLUMN IF NOT EXISTS "CertificadoCalidad" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "ControlCalidad" boolean DEFAULT false;
+CREATE VIEW "VfrmCICCProveedor" AS
+  SELECT p."IDProveedor", p."DescProveedor", p."IDReferencial", r."DescReferencial", p."NCertificado",
+         p."FechaValidezHomologacion", p."Homologable"
+    FROM "tbMaestroProveedor" p LEFT JOIN "tbMaestroReferencial" r ON r."IDReferencial" = p."IDReferencial";
+CREATE VIEW "VfrmCICCArticuloProveedor" AS
+  SELECT ap."IDArticulo", a."DescArticulo", ap."IDProveedor", p."DescProveedor", ap."RefProveedor",
+         ap."CertificadoCalidad", ap."ControlCalidad"
+    FROM "tbArticuloProveedor" ap
+    JOIN "tbMaestroArticulo" a ON a."IDArticulo" = ap."IDArticulo"
+    JOIN "tbMaestroProveedor" p ON p."IDProveedor" = ap."IDProveedor";
+
+-- The rating of the purchase delivery notes' lines by criterion (CIActMasiva: the demerit each
+-- got, whether it was right and by how much it differed), with the note's supplier and date.
+CREATE VIEW "VfrmCIActualizacionMasivaDemeritos" AS
+  SELECT v."IDValoracion", v."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDProveedor",
+         p."DescProveedor", l."IDArticulo", l."DescArticulo", v."IDCriterio", cr."DescCriterio", v."IDDemerito",
+         d."DescDemerito", v."Correcto", v."Diferencia", v."Previsto", v."Real", v."Valor"
+    FROM "tbAlbaranCompraValoracion" v
+    JOIN "tbAlbaranCompraLinea" l ON l."IDLineaAlbaran" = v."IDLineaAlbaran"
+    JOIN "tbAlbaranCompraCabecera" c ON c."IDAlbaran" = l."IDAlbaran"
+    LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor"
+    LEFT JOIN "tbMaestroCriterioValoracion" cr ON cr."IDCriterio" = v."IDCriterio"
+    LEFT JOIN "tbMaestroDemerito" d ON d."IDDemerito" = v."IDDemerito";
+
+-- The customers' deliveries against their orders (CICalificacionSuministro and 067's supply rating):
+-- each sales delivery note line of an order line, the date promised (FechaEntrega) and delivered
+-- (FechaAlbaran), the days late (positive) or early (negative), the customer's margins, the
+-- quantities ordered and served, the order line's state and the note's type.
+CREATE VIEW "vCTLCICumplimientoEntregas" AS
+  SELECT l."IDLineaAlbaran", l."IDAlbaran", a."NAlbaran", a."FechaAlbaran", a."IDTipoAlbaran", pl."IDLineaPedido",
+         pl."IDPedido", pc."NPedido", a."IDCliente", c."DescCliente", c."MargenAdelanto", c."MargenRetraso",
+         l."IDArticulo", l."DescArticulo", pl."FechaEntrega", pl."QPedida", l."QServida", pl."Estado",
+         CAST(a."FechaAlbaran" AS date) - CAST(pl."FechaEntrega" AS date) AS "Diferencia"
+    FROM "tbAlbaranVentaLinea" l
+    JOIN "tbAlbaranVentaCabecera" a ON a."IDAlbaran" = l."IDAlbaran"
+    JOIN "tbPedidoVentaLinea" pl ON pl."IDLineaPedido" = l."IDLineaPedido"
+    JOIN "tbPedidoVentaCabecera" pc ON pc."IDPedido" = pl."IDPedido"
+    LEFT JOIN "tbMaestroCliente" c ON c."IDCliente" = a."IDCliente";
+
+-- The suppliers with their current rating (ProveedorValoracion): the latest of their ratings
+-- (tbProveedorValoracion), its grade and whether it approves the supplier.
+CREATE VIEW "vFrmProveedorValoracion" AS
+  SELECT p."IDProveedor", p."DescProveedor", v."IDValoracion", v."IDCalificacion", k."DescCalificacion", k."Homologable",
+         v."FechaDesdeCalificada", v."FechaHastaCalificada", v."FechaUltimaCalificacion", v."ResultadoActual",
+         v."IDCalificacionCC", v."ResultadoActualCC", v."IDCalificacionFinal", v."IDCalificacionFinalCC",
+         v."FechaDesde", v."FechaHasta"
+    FROM "tbMaestroProveedor" p
+    LEFT JOIN (SELECT DISTINCT ON ("IDProveedor") * FROM "tbProveedorValoracion"
+                ORDER BY "IDProveedor", "FechaUltimaCalificacion" DESC NULLS LAST, "IDValoracion" DESC) v
+      ON v."IDProveedor" = p."IDProveedor"
+    LEFT JOIN "tbMaestroCalificacion" k ON k."IDCalificacion" = v."IDCalificacion";
+
+-- The procedures' audits (MntoAuditoriaProcedimiento): the audit's responsible and, on each line
+-- (a procedure audited), its auditor, the department audited and its responsible; the lines with
+-- the descriptions of their codes.
+ALTER TABLE "tbAuditoriaProcedimiento" ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(25);
+ALTER TABLE "tbAuditoriaProcedimientoLinea"
+    ADD COLUMN IF NOT EXISTS "IDAuditor" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IDDepartamentoAuditado" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(25);
+CREATE VIEW "frmMntoAuditoriaProcedimiento" AS
+  SELECT a.*, r."DescResponsable"
+    FROM "tbAuditoriaProcedimiento" a LEFT JOIN "tbMaestroResponsable" r ON r."IDResponsable" = a."IDResponsable";
+CREATE VIEW "vfrmAuditoriasProcedimientosLineas" AS
+  SELECT l.*, p."DescProcedimiento", au."DescAuditor", r."DescResponsable"
+    FROM "tbAuditoriaProcedimientoLinea" l
+    LEFT JOIN "tbMaestroProcedimiento" p ON p."IDProcedimiento" = l."IDProcedimiento"
+    LEFT JOIN "tbMaestroAuditor" au ON au."IDAuditor" = l."IDAuditor"
+    LEFT JOIN "tbMaestroResponsable" r ON r."IDResponsable" = l."IDResponsable";
+
+-- The quality system's procedures (MntoProcedimiento): the procedure's text, document, responsible
+-- and reviewer; the checks (of quality or of implementation, TipoChequeo: enumTipoChequeo) a
+-- procedure is audited on, its departments and its revisions (who reviewed, their note), each with
+-- the descriptions of its codes.
+ALTER TABLE "tbMaestroProcedimiento"
+    ADD COLUMN IF NOT EXISTS "Texto" text,
+    ADD COLUMN IF NOT EXISTS "URLPresupuesto" varchar(500),
+    ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IDRevisado" varchar(25);
+ALTER TABLE "tbMaestroChequeo" ADD COLUMN IF NOT EXISTS "TipoChequeo" integer DEFAULT 0;
+ALTER TABLE "tbProcedimientoRevision"
+    ADD COLUMN IF NOT EXISTS "IDRevisado" varchar(25),
+    ADD COLUMN IF NOT EXISTS "Texto" text;
+CREATE VIEW "frmMntoProcedimiento" AS
+  SELECT p.*, r."DescResponsable", v."DescResponsable" AS "DescRevisado"
+    FROM "tbMaestroProcedimiento" p
+    LEFT JOIN "tbMaestroResponsable" r ON r."IDResponsable" = p."IDResponsable"
+    LEFT JOIN "tbMaestroResponsable" v ON v."IDResponsable" = p."IDRevisado";
+CREATE VIEW "vFRMProcedimientoChequeoCalidad" AS
+  SELECT pc.*, c."DescChequeo", c."TipoChequeo"
+    FROM "tbProcedimientoChequeo" pc JOIN "tbMaestroChequeo" c ON c."IDChequeo" = pc."IDChequeo"
+   WHERE COALESCE(c."TipoChequeo", 0) = 0;
+CREATE VIEW "vFRMProcedimientoChequeoImplantacion" AS
+  SELECT pc.*, c."DescChequeo", c."TipoChequeo"
+    FROM "tbProcedimientoChequeo" pc JOIN "tbMaestroChequeo" c ON c."IDChequeo" = pc."IDChequeo"
+   WHERE c."TipoChequeo" = 1;
+CREATE VIEW "vfrmProcedimientoRevisionResponsables" AS
+  SELECT pr.*, r."DescResponsable" AS "DescRevisado"
+    FROM "tbProcedimientoRevision" pr LEFT JOIN "tbMaestroResponsable" r ON r."IDResponsable" = pr."IDRevisado";

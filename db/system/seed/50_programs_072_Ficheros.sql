@@ -1,0 +1,7 @@
+-- 072 Ficheros: the business objects of the file models, their layout, parameters and declarations.
+SELECT standin.seed_entity('FicherosModelo', 'tbFicherosModelo', 'Cyrinex.Expertis.Business.Ficheros.FicherosModelo', 'Expertis.Business.Ficheros', 'DescModelo', '{IDModelo}', '{DescModelo}');
+SELECT standin.seed_entity('FicherosModeloDetalle', 'tbFicherosModeloDetalle', 'Cyrinex.Expertis.Business.Ficheros.FicherosModeloDetalle', 'Expertis.Business.Ficheros', 'Descripcion', '{IDTipoFichero,Pagina,Numero}', '{Descripcion}');
+SELECT standin.seed_entity('FicheroParametros', 'tbFicherosParametros', 'Cyrinex.Expertis.Business.Ficheros.FicheroParametros', 'Expertis.Business.Ficheros', NULL, '{IDParametro}', '{NIFDeclarante}');
+SELECT standin.seed_entity('FicherosModeloDeclaracion', 'tbFicherosModeloDeclaracion', 'Cyrinex.Expertis.Business.Ficheros.FicherosModeloDeclaracion', 'Expertis.Business.Ficheros', NULL, '{IDDeclaracion}', '{IDTipoFichero}');
+SELECT standin.seed_entity('FicherosModeloDeclaracionDatos', 'tbFicherosModeloDeclaracionDatos', 'Cyrinex.Expertis.Business.Ficheros.FicherosModeloDeclaracionDatos', 'Expertis.Business.Ficheros', NULL, '{IDLineaDeclaracion}', '{IDDeclaracion}');
+SELECT standin.seed_entity('FicherosModeloResultado', 'tbFicherosModeloResultado', 'Cyrinex.Expertis.Business.Ficheros.FicherosModeloResultado', 'Expertis.Business.Ficheros', NULL, '{IDLineaDeclaracion}', '{IDDeclaracion}');
