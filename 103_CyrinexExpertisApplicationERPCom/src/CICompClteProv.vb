@@ -149,7 +149,7 @@ Public Class CICompClteProv
                         odtbCompensacion.Rows.Add(odrwCobro)
                     Next
                     'Creamos la clase que va a recopilar los datos de la compensación
-                    Dim odscsi As New DataSimulacionContableInfoCompensacion(odtbCompensacion)
+                    Dim odscsi As New DataSimulacionContableInfoCompensacion(jngPagos.SaveServerChecks(), jngCobros.SaveServerChecks())
                     odscsi.IDEjercicio = strIDEjercicio
                     odscsi.FechaApunte = frmFechaApunte.FechaApunte
                     odscsi.Caption = "Simulación Contable - COMPENSACIÓN -"
@@ -426,7 +426,7 @@ Public Class CICompClteProv
     ''' counts as 0.
     ''' </summary>
     Private Sub jngCobros_RecordChecked(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.CheckedEventArgs)
-        If CType(e.CheckState, Cyrinex.Expertis.Engine.UI.CheckState) <> Cyrinex.Expertis.Engine.UI.CheckState.UnChecked Then
+        If CType(e.CheckState, Cyrinex.Expertis.Engine.UI.CheckStates) <> Cyrinex.Expertis.Engine.UI.CheckStates.UnChecked Then
             Me.fwiTotalMarcadoCobro.Value = Me.fwiTotalMarcadoCobro.Value + Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
         Else
             Me.fwiTotalMarcadoCobro.Value = Me.fwiTotalMarcadoCobro.Value - Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
@@ -459,7 +459,7 @@ Public Class CICompClteProv
     End Sub
 
     Private Sub jngPagos_RecordChecked(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.CheckedEventArgs)
-        If CType(e.CheckState, Cyrinex.Expertis.Engine.UI.CheckState) <> Cyrinex.Expertis.Engine.UI.CheckState.UnChecked Then
+        If CType(e.CheckState, Cyrinex.Expertis.Engine.UI.CheckStates) <> Cyrinex.Expertis.Engine.UI.CheckStates.UnChecked Then
             Me.fwiTotalMarcadoPago.Value = Me.fwiTotalMarcadoPago.Value + Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
         Else
             Me.fwiTotalMarcadoPago.Value = Me.fwiTotalMarcadoPago.Value - Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
@@ -537,7 +537,7 @@ Public Class CICompClteProv
     ''' VB copies a property passed ByRef back after the call, so passing a box's Value here updates
     ''' that box.
     ''' </summary>
-    Protected Sub CalcularTotales(ByVal Grid As Grid, ByRef dblTotal As Double)
+    Protected Sub CalcularTotales(ByVal Grid As Grid, ByRef dblTotal As Object)
         dblTotal = CType(Grid.GetTotal(Grid.Columns("ImpVencimientoA"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
         dblTotal = xRound(dblTotal, mlngDecimales_A)
     End Sub

@@ -181,6 +181,10 @@ Public Class frmDesglose
         End Select
 
         ' Grid - Vista sin datos (Macro-personalización y Data Security, Inaccesibles en el Diseño)
+        ' The grid reads the view on its own, with no rows (it is no detail of a record here).
+        Me.jngConsulta.RelationMode = RelationMode.NoRelation
+        Me.jngConsulta.Filter = New Filter
+        Me.jngConsulta.Filter.Add(New NoRowsFilterItem)
         Me.RetrieveData(DataProviderActions.SelectForView, Nothing, Nothing)
 
     End Sub

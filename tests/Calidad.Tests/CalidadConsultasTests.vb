@@ -159,3 +159,84 @@ Partial Public Class CalidadPantallasTests
     End Sub
 
 End Class
+
+' The articles' FMEA.
+Partial Public Class CalidadPantallasTests
+
+    ''' <summary>The valve's assembly operation leads to its leak failure mode (severity 7, detection 4), and the mode to its cause with its risk number.</summary>
+    <Test()> Public Sub AMFEMuestraLosModosDeFalloDeLaOperacionYSusCausas()
+        Dim form As SimpleMnto = DirectCast(Abrir("MAMFE"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"CAL-VALV"})
+            Application.DoEvents()
+            Dim ruta As Grid = Control(Of Grid)(form, "GridRuta")
+            CollectionAssert.Contains(Campo(ruta, "IDRutaOp"), "110001", String.Join(" / ", Dialogos))
+            ruta.Row = Campo(ruta, "IDRutaOp").IndexOf("110001")
+            form.GetType().GetMethod("GridRuta_SelectionChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {ruta, EventArgs.Empty})
+            Dim modos As Grid = Control(Of Grid)(form, "GridTipoFallo")
+            CollectionAssert.AreEqual(New String() {"110001"}, Campo(modos, "IDModoFallo"))
+            Assert.AreEqual(7, CInt(modos.GetRow(0).Cells("MaximaGravedad").Value))
+            Assert.AreEqual(4, CInt(modos.GetRow(0).Cells("MaximaDeteccion").Value))
+            modos.Row = 0
+            form.GetType().GetMethod("GridTipoFallo_SelectionChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {modos, EventArgs.Empty})
+            Dim causas As Grid = Control(Of Grid)(form, "GridCausa")
+            CollectionAssert.AreEqual(New String() {"110001"}, Campo(causas, "IDCausa"))
+            Assert.AreEqual(84.0, CDbl(causas.GetRow(0).Cells("NPR").Value))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class
+
+' The parts per million claimed by customer and article.
+Partial Public Class CalidadPantallasTests
+
+    ''' <summary>The customer's 2 valves claimed of 1000 invoiced are 2000 parts per million.</summary>
+    <Test()> Public Sub CIPPMClienteArticuloCalculaLasPiezasPorMillonReclamadas()
+        Dim form As CIMnto = DirectCast(Abrir("CIPPMCLIART"), CIMnto)
+        Try
+            Control(Of AdvSearch)(form, "AdvCliente").Value = "CALCLI"
+            form.Execute()
+            Application.DoEvents()
+            Dim dt As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Dim filas() As DataRow = dt.Select("IDArticulo = 'CAL-VALV'")
+            Assert.AreEqual(1, filas.Length, String.Join(" / ", Dialogos))
+            Assert.AreEqual(1000.0, CDbl(filas(0)("CantidadFacturada")))
+            Assert.AreEqual(2.0, CDbl(filas(0)("CantidadReclamada")))
+            Assert.AreEqual(2000L, CLng(filas(0)("PPM")))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class
+
+' The quality assurance plans.
+Partial Public Class CalidadPantallasTests
+
+    ''' <summary>The valve's plan shows its customer, its accepted initial samples and its planning element with its responsible; its description changed is saved.</summary>
+    <Test()> Public Sub MntoPacMuestraElPlanConSuAceptacionYLoGuarda()
+        Dim bo As New Pac
+        Dim form As SimpleMnto = DirectCast(Abrir("MPAC"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"PAC-0001"})
+            Application.DoEvents()
+            Assert.AreEqual("CALCLI", form.CurrentRow("IDCliente"), String.Join(" / ", Dialogos))
+            Dim aceptacion As Grid = Control(Of Grid)(form, "GridPacAceptacion")
+            CollectionAssert.AreEqual(New String() {"Muestras iniciales"}, Campo(aceptacion, "Texto"))
+            Assert.AreEqual(1, CInt(aceptacion.GetRow(0).Cells("Aceptado").Value))
+            Dim elementos As Grid = Control(Of Grid)(form, "GridPacElementoLinea")
+            CollectionAssert.AreEqual(New String() {"Responsable de calidad"}, Campo(elementos, "DescResponsable"))
+            form.CurrentRow("DescPac") = "Plan de aseguramiento de la válvula de bola"
+            form.UpdateData()
+            Assert.AreEqual("Plan de aseguramiento de la válvula de bola", bo.SelOnPrimaryKey("PAC-0001").Rows(0)("DescPac"), String.Join(" / ", Dialogos))
+        Finally
+            ShellSession.CloseForms()
+            Dim dt As DataTable = bo.SelOnPrimaryKey("PAC-0001")
+            dt.Rows(0)("DescPac") = "Plan de la válvula de bola"
+            bo.Update(dt)
+        End Try
+    End Sub
+
+End Class

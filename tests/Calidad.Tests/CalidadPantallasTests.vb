@@ -199,6 +199,7 @@
     <TestCase("CIACCCLI", Nothing, Nothing)>
     <TestCase("CICCARTPROV", "IDArticulo", "CAL-VALV")>
     <TestCase("CICALIFSUMINISTRO", "NAlbaran", "AV011-1")>
+    <TestCase("CINUMINCCLI", "IDCliente", "CALCLI")>
     Public Sub UnaConsultaListaSusFilas(ByVal [alias] As String, ByVal columna As String, ByVal valor As String)
         Dim form As CIMnto = DirectCast(Abrir([alias]), CIMnto)
         Try

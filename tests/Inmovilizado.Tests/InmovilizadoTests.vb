@@ -358,7 +358,12 @@
         timer.Start()
         Try
             boton.PerformClick()
-            Application.DoEvents()
+            ' The table may show after the click returns (its progress window first): wait for it.
+            Dim hasta As Date = Now.AddSeconds(20)
+            While años.Count = 0 AndAlso Now < hasta
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
         Finally
             timer.Dispose()
         End Try

@@ -81,16 +81,34 @@ CREATE OR REPLACE VIEW "vPartidaFacturaCompra" AS
       JOIN "tbFacturaCompraCabecera" c ON c."IDFactura" = l."IDFactura"
       LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor";
 
--- Allocations to customers, with the customer's zone, market and country.
+-- The customer's legal representative (016 Clientes declares it too, later).
+ALTER TABLE "tbMaestroCliente" ADD COLUMN IF NOT EXISTS "NIFRepresentanteLegal" varchar(25);
+
+-- Allocations to customers, with the customer's zone, market and country, and the people the
+-- profitability query classifies customers by (RentabilidadClasif): its account manager
+-- (GestorComercial: the customer's own representative for any article, the one with the largest
+-- share), its legal representative (RepresentanteLegal: the NIF of tbMaestroCliente) and the
+-- representative of its zone (RepresentanteEcr: the zone's representative for any type and family).
 CREATE OR REPLACE VIEW "vRentabilidadPorCliente" AS
     SELECT pi."IDPartidaImputacion", pi."Fecha", pi."TipoOrigen", pi."IDOrigen", pi."IG", pi."Importe",
            cl."IDCliente", cl."DescCliente", cl."IDZona", z."DescZona", cl."IDMercado", m."DescMercado",
-           cl."IDPais", pa."DescPais"
+           cl."IDPais", pa."DescPais",
+           gc."IDRepresentante" AS "IDGestorComercial", gcr."DescRepresentante" AS "DescGestorComercial",
+           cl."NIFRepresentanteLegal",
+           zr."IDRepresentante" AS "IDRepresentanteEcr", zrr."DescRepresentante" AS "DescRepresentanteEcr"
       FROM "tbPartidaImputacion" pi
       JOIN "tbMaestroCliente" cl ON cl."IDCliente" = pi."IDPartida"
       LEFT JOIN "tbMaestroZona" z ON z."IDZona" = cl."IDZona"
       LEFT JOIN "tbMaestroMercado" m ON m."IDMercado" = cl."IDMercado"
       LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = cl."IDPais"
+      LEFT JOIN LATERAL (SELECT cr."IDRepresentante" FROM "tbClienteRepresentante" cr
+                          WHERE cr."IDCliente" = cl."IDCliente" AND COALESCE(cr."IDArticulo", '') = ''
+                          ORDER BY cr."Porcentaje" DESC, cr."IDRepresentante" LIMIT 1) gc ON true
+      LEFT JOIN "tbMaestroRepresentante" gcr ON gcr."IDRepresentante" = gc."IDRepresentante"
+      LEFT JOIN LATERAL (SELECT r."IDRepresentante" FROM "tbZonaRepresentante" r
+                          WHERE r."IDZona" = cl."IDZona" AND COALESCE(r."IDTipo", '') = '' AND COALESCE(r."IDFamilia", '') = ''
+                          ORDER BY r."Porcentaje" DESC, r."IDRepresentante" LIMIT 1) zr ON true
+      LEFT JOIN "tbMaestroRepresentante" zrr ON zrr."IDRepresentante" = zr."IDRepresentante"
      WHERE pi."TipoPartida" = 0;
 
 -- Allocations to articles, with the article's type and family.
@@ -114,3 +132,30 @@ CREATE OR REPLACE VIEW "vPartidaDiario" AS
       FROM "tbDiarioContable" d
       LEFT JOIN "tbPlanContable" p ON p."IDEjercicio" = d."IDEjercicio" AND p."IDCContable" = d."IDCContable"
      WHERE d."IDCContable" LIKE '6%' OR d."IDCContable" LIKE '7%';
+
+-- Work report lines (tbObraMODControl) as allocation sources: their labour cost, the worker and the
+-- customer of the work (PartidaOrigen.cnPartesTrabajo, charged as expense).
+CREATE OR REPLACE VIEW "vPartidaPartesTrabajo" AS
+    SELECT m."IDLineaMODControl" AS "IDOrigen", m."Fecha", m."IDOperario", m."DescOperario", m."IDObra", m."NObra",
+           o."IDCliente", COALESCE(cl."DescCliente", m."DescOperario") AS "Descripcion", m."DescTrabajo",
+           m."HorasRealMod", COALESCE(m."ImpRealModA", 0) AS "ImporteA",
+           EXISTS (SELECT 1 FROM "tbPartidaImputacion" pi
+                    WHERE pi."TipoOrigen" = 3 AND pi."IDOrigen" = m."IDLineaMODControl") AS "Imputada"
+      FROM "tbObraMODControl" m
+      LEFT JOIN "tbObraCabecera" o ON o."IDObra" = m."IDObra"
+      LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = o."IDCliente";
+
+-- The worker who incurred an expense of a work and the account it is booked to.
+ALTER TABLE "tbObraGastoControl" ADD COLUMN IF NOT EXISTS "IDOperario" varchar(25);
+ALTER TABLE "tbObraGastoControl" ADD COLUMN IF NOT EXISTS "IDCContable" varchar(25);
+
+-- Expense lines of works (tbObraGastoControl) as allocation sources (PartidaOrigen.cnGastos,
+-- charged as expense): their real amount, worker and account.
+CREATE OR REPLACE VIEW "vPartidaGastos" AS
+    SELECT g."IDLineaGastoControl" AS "IDOrigen", g."Fecha", g."IDOperario", g."IDCContable", g."IDObra", g."NObra",
+           g."IDGasto", COALESCE(g."DescGasto", mg."DescGasto") AS "Descripcion",
+           COALESCE(g."ImpRealGastoA", 0) AS "ImporteA",
+           EXISTS (SELECT 1 FROM "tbPartidaImputacion" pi
+                    WHERE pi."TipoOrigen" = 4 AND pi."IDOrigen" = g."IDLineaGastoControl") AS "Imputada"
+      FROM "tbObraGastoControl" g
+      LEFT JOIN "tbMaestroGasto" mg ON mg."IDGasto" = g."IDGasto";

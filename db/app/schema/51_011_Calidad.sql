@@ -223,3 +223,73 @@ CREATE VIEW "vFRMProcedimientoChequeoImplantacion" AS
 CREATE VIEW "vfrmProcedimientoRevisionResponsables" AS
   SELECT pr.*, r."DescResponsable" AS "DescRevisado"
     FROM "tbProcedimientoRevision" pr LEFT JOIN "tbMaestroResponsable" r ON r."IDResponsable" = pr."IDRevisado";
+
+-- The articles' FMEA (AMFE): the articles, their route's operations, the failure modes of an
+-- operation (IDRutaOp) with the highest severity of their effects and detection of their controls,
+-- and the modes' effects, causes (occurrence and risk priority number, NPR) and controls.
+ALTER TABLE "tbAMFEModoFallo" ADD COLUMN IF NOT EXISTS "IDRutaOp" integer;
+ALTER TABLE "tbAMFECausa"
+    ADD COLUMN IF NOT EXISTS "Ocurrencia" integer DEFAULT 0,
+    ADD COLUMN IF NOT EXISTS "NPR" double precision DEFAULT 0;
+CREATE VIEW "frmMntoArticulos" AS SELECT a.* FROM "tbMaestroArticulo" a;
+CREATE VIEW "vFrmAMFERuta" AS
+  SELECT r."IDRutaOp", r."IDArticulo", r."IDRuta", r."Secuencia", r."IDOperacion", r."DescOperacion", r."IDCentro", r."Critica"
+    FROM "tbRuta" r;
+CREATE VIEW "vFrmAMFEMntoModoFallo" AS
+  SELECT m.*,
+         COALESCE((SELECT max(e."Gravedad") FROM "tbAMFEEfecto" e WHERE e."IDModoFallo" = m."IDModoFallo"), 0) AS "MaximaGravedad",
+         COALESCE((SELECT max(c."Deteccion") FROM "tbAMFEControl" c WHERE c."IDModoFallo" = m."IDModoFallo"), 0) AS "MaximaDeteccion"
+    FROM "tbAMFEModoFallo" m;
+CREATE VIEW "vFrmAMFEEfecto" AS SELECT e.* FROM "tbAMFEEfecto" e;
+CREATE VIEW "vFrmAMFEMntoCausa" AS SELECT c.* FROM "tbAMFECausa" c;
+CREATE VIEW "vFrmAMFEControl" AS SELECT c.* FROM "tbAMFEControl" c;
+
+-- The customers' claims (CINumeroIncidenciasCliente and its report): each internal non-conformity of
+-- a customer with its date (the screen's filters), the customer, the article and the cause of the
+-- rejection; one incident a row (NIncidencias 1), so the screen and the report count them.
+CREATE VIEW "vCIIncidenciaInternaInfo" AS
+  SELECT i."IDIncidencia", i."FechaIncidencia", i."IDCliente", c."DescCliente", 1 AS "NIncidencias",
+         i."QRecepcionada", i."QRechazada"
+    FROM "tbIncidenciaInterna" i LEFT JOIN "tbMaestroCliente" c ON c."IDCliente" = i."IDCliente"
+   WHERE i."IDCliente" IS NOT NULL;
+CREATE VIEW "vCIIncidenciaInternaInfArt" AS
+  SELECT v.*, i."IDArticulo", a."DescArticulo"
+    FROM "vCIIncidenciaInternaInfo" v JOIN "tbIncidenciaInterna" i ON i."IDIncidencia" = v."IDIncidencia"
+    LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
+CREATE VIEW "vCIIncidenciaInternaInfArtCausas" AS
+  SELECT v.*, i."IDCausaRechazo", r."DescCausaRechazo"
+    FROM "vCIIncidenciaInternaInfArt" v JOIN "tbIncidenciaInterna" i ON i."IDIncidencia" = v."IDIncidencia"
+    LEFT JOIN "tbMaestroCausaRechazo" r ON r."IDCausaRechazo" = i."IDCausaRechazo";
+
+-- The quality assurance plans (MntoPac): the plan's customer, offer, drawing, lot, start and sample
+-- dates, yearly forecast quantity, its team leader and what it covers (order or offer, customer's
+-- drawing, regulations, safety); the acceptance results (cycle, internal defective, dimension,
+-- changeover, accepted: enumPacAceptacion); the team (each member's position and user) and the
+-- planning elements with their responsible, each with the descriptions of its codes.
+ALTER TABLE "tbPac"
+    ADD COLUMN IF NOT EXISTS "IDCliente" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IDOfertaComercial" integer,
+    ADD COLUMN IF NOT EXISTS "NumOferta" varchar(25),
+    ADD COLUMN IF NOT EXISTS "EdicionPlano" varchar(50),
+    ADD COLUMN IF NOT EXISTS "Lote" varchar(50),
+    ADD COLUMN IF NOT EXISTS "FechaInicio" timestamp,
+    ADD COLUMN IF NOT EXISTS "FechaMuestra" timestamp,
+    ADD COLUMN IF NOT EXISTS "QAnualPrev" double precision DEFAULT 0,
+    ADD COLUMN IF NOT EXISTS "IDUsuarioRE" varchar(50),
+    ADD COLUMN IF NOT EXISTS "PedidoOferta" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "PlanoCliente" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "Reglamentacion" boolean DEFAULT false,
+    ADD COLUMN IF NOT EXISTS "Seguridad" boolean DEFAULT false;
+ALTER TABLE "tbPacAceptacion"
+    ADD COLUMN IF NOT EXISTS "Ciclo" integer DEFAULT 0,
+    ADD COLUMN IF NOT EXISTS "DefectivoInterno" integer DEFAULT 0,
+    ADD COLUMN IF NOT EXISTS "Cota" integer DEFAULT 0,
+    ADD COLUMN IF NOT EXISTS "TCambio" integer DEFAULT 0,
+    ADD COLUMN IF NOT EXISTS "Aceptado" integer DEFAULT 1;
+ALTER TABLE "tbPacEquipo"
+    ADD COLUMN IF NOT EXISTS "IDCargo" varchar(25),
+    ADD COLUMN IF NOT EXISTS "IDUsuario" uuid;
+ALTER TABLE "tbPacElementoLinea" ADD COLUMN IF NOT EXISTS "IDResponsable" varchar(25);
+CREATE VIEW "VfrmPacElementoLinea" AS
+  SELECT l.*, r."DescResponsable"
+    FROM "tbPacElementoLinea" l LEFT JOIN "tbMaestroResponsable" r ON r."IDResponsable" = l."IDResponsable";

@@ -70,3 +70,31 @@ INSERT INTO tbmaestrochequeo (idchequeo, descchequeo, tipochequeo) VALUES ('CHQ-
        ('CHQ-IMP', 'Procedimiento aplicado', 1) ON CONFLICT DO NOTHING;
 INSERT INTO tbprocedimientochequeo (idprocchequeo, idprocedimiento, idchequeo) VALUES (110001, 'PC-01', 'CHQ-DOC') ON CONFLICT DO NOTHING;
 INSERT INTO tbprocedimientorevision (idprocrev, idprocedimiento, fecharevision, idrevisado) VALUES (110001, 'PC-01', '2026-01-15', 'RCAL') ON CONFLICT DO NOTHING;
+
+-- The valve's FMEA: its assembly operation, a leak failure mode with its effect (severity 7), its
+-- cause (occurrence 3) and its control (detection 4).
+INSERT INTO tbruta (idrutaop, idarticulo, idruta, secuencia, idoperacion, descoperacion)
+VALUES (110001, 'CAL-VALV', '01', 10, 'MONT', 'Montaje de la válvula') ON CONFLICT DO NOTHING;
+INSERT INTO tbamfemodofallo (idmodofallo, descmodofallo, idrutaop) VALUES (110001, 'Fuga por el asiento', 110001) ON CONFLICT DO NOTHING;
+INSERT INTO tbamfeefecto (idefecto, descefecto, gravedad, idmodofallo, seguridad, significativa)
+VALUES (110001, 'Pérdida de presión', 7, 110001, false, true) ON CONFLICT DO NOTHING;
+INSERT INTO tbamfecausa (idcausa, desccausa, idmodofallo, ocurrencia, npr) VALUES ('110001', 'Junta mal asentada', 110001, 3, 84) ON CONFLICT DO NOTHING;
+INSERT INTO tbamfecontrol (idcontrol, desccontrol, deteccion, idmodofallo) VALUES (110001, 'Prueba de estanqueidad', 4, 110001) ON CONFLICT DO NOTHING;
+
+-- The customer's valves invoiced (1000) and a claim of 2 of them: 2000 parts per million.
+INSERT INTO tbfacturaventacabecera (idfactura, nfactura, fechafactura, idcliente, cambioa, cambiob)
+VALUES (110001, 'FV011-1', '2026-03-10', 'CALCLI', 1, 1) ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturaventalinea (idlineafactura, idfactura, idarticulo, descarticulo, cantidad, precio, importe, importea, importeb)
+VALUES (110001, 110001, 'CAL-VALV', 'Válvula de bola', 1000, 20, 20000, 20000, 20000) ON CONFLICT DO NOTHING;
+INSERT INTO tbincidenciainterna (idincidencia, fechaincidencia, idarticulo, idcliente, qrecepcionada)
+VALUES ('NCI000902', '2026-03-20', 'CAL-VALV', 'CALCLI', 2) ON CONFLICT DO NOTHING;
+
+-- The valve's quality assurance plan for the customer: a member of its team, an acceptance result
+-- and a planning element.
+INSERT INTO tbpac (idpac, descpac, idarticulo, fechapac, idcliente, fechainicio, qanualprev, planocliente)
+VALUES ('PAC-0001', 'Plan de la válvula de bola', 'CAL-VALV', '2026-01-20', 'CALCLI', '2026-01-20', 5000, true) ON CONFLICT DO NOTHING;
+INSERT INTO tbpacaceptacion (idpacaceptacion, idpac, texto, ciclo, defectivointerno, cota, tcambio, aceptado)
+VALUES (110001, 'PAC-0001', 'Muestras iniciales', 12, 0, 1, 15, 1) ON CONFLICT DO NOTHING;
+INSERT INTO tbpacequipo (idpacequipo, idpac, texto) VALUES (110001, 'PAC-0001', 'Responsable de calidad del proyecto') ON CONFLICT DO NOTHING;
+INSERT INTO tbpacelementolinea (idpacelementolinea, idpac, descpacelemento, idresponsable)
+VALUES (110001, 'PAC-0001', 'Aprobación de muestras', 'RCAL') ON CONFLICT DO NOTHING;

@@ -24,3 +24,12 @@ SELECT standin.seed_program('Calidad y mantenimiento', 'Consultas calidad', 'CIC
 SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'PROVVALORACION', 'Valoración de Proveedores', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.ProveedorValoracion');
 SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'MAUDITPROC', 'Auditorías de Procedimientos', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.MntoAuditoriaProcedimiento');
 SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'MPROCEDIMIENTO', 'Procedimientos', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.MntoProcedimiento');
+SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'MAMFE', 'AMFE', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.AMFE');
+SELECT standin.seed_program('Calidad y mantenimiento', 'Consultas calidad', 'CIPPMCLIART', 'PPM por Cliente y Artículo', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.CIPPMClienteArticulo');
+SELECT standin.seed_program('Calidad y mantenimiento', 'Consultas calidad', 'CINUMINCCLI', 'Número de Incidencias por Cliente', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.CINumeroIncidenciasCliente');
+SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'MPAC', 'Planes de Aseguramiento de Calidad', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.MntoPac');
+-- The quality plan's acceptance results (tbPacAceptacion.Aceptado; new results accepted).
+INSERT INTO xenumerate (nombenum, nombmiembro, valor)
+SELECT e.nombenum, e.nombmiembro, e.valor
+  FROM (VALUES ('enumPacAceptacion', 'NoAceptado', 0), ('enumPacAceptacion', 'Aceptado', 1)) AS e (nombenum, nombmiembro, valor)
+ WHERE NOT EXISTS (SELECT 1 FROM xenumerate x WHERE x.nombenum = e.nombenum AND x.nombmiembro = e.nombmiembro);
