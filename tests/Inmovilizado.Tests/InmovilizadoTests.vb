@@ -346,24 +346,20 @@
         Dim boton As Cyrinex.Expertis.Engine.UI.Button = Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "BtnTablaAmortiz")
         Assert.IsTrue(boton.Visible)
         Dim años As New List(Of String)
-        ' The table computes behind its progress window, which closes by itself; then it is read and closed.
+        ' The table computes in its Load behind a progress window, so it may already show before its grid
+        ' is filled: it is read until it has its years (or time runs out), then closed.
+        Dim hasta As Date = Now.AddSeconds(30)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    Dim tabla As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "frmTablaAmortiz" AndAlso f.Visible)
                                    If tabla IsNot Nothing Then
                                        años = Ayudas.Columna(Ayudas.Control(Of Janus.Windows.GridEX.GridEX)(tabla, "GridAmortizaciones"), "Año")
-                                       tabla.Close()
+                                       If años.Count > 0 OrElse Now > hasta Then tabla.Close()
                                    End If
                                End Sub
         timer.Start()
         Try
             boton.PerformClick()
-            ' The table may show after the click returns (its progress window first): wait for it.
-            Dim hasta As Date = Now.AddSeconds(20)
-            While años.Count = 0 AndAlso Now < hasta
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            End While
         Finally
             timer.Dispose()
         End Try
