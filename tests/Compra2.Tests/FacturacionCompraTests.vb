@@ -42,23 +42,23 @@
             Dim propuesta As Integer = 0
             Dim accion As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Facturar")
             ' Yes to invoicing the lines; No to opening the invoice made (the invoice screen is another part's).
-            Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
-                                Function(texto) If(texto.StartsWith("Se va a proceder"), System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.No),
-                                Sub(f)
-                                    If f.GetType().Name <> "frmFacturacionProvisional" Then
-                                        ' The log of the invoices made.
-                                        f.DialogResult = System.Windows.Forms.DialogResult.OK
-                                        f.Close()
-                                        Return
-                                    End If
-                                    Dim dt As DataTable = DirectCast(Control(Of Cyrinex.Expertis.Engine.UI.Grid)(f, "jngDatos").DataSource, DataTable)
-                                    propuesta = dt.Rows.Count
-                                    For Each dr As DataRow In dt.Rows
-                                        dr("SuFactura") = su
-                                        dr("SuFechaFactura") = Today
-                                    Next
-                                    Control(Of Cyrinex.Expertis.Engine.UI.Button)(f, "cmbOK").PerformClick()
-                                End Sub)
+            Ayudas.Responder(Sub() accion.ActionSub.Invoke(),
+                             Function(texto) If(texto.StartsWith("Se va a proceder"), System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.No),
+                             Sub(f)
+                                 If f.GetType().Name <> "frmFacturacionProvisional" Then
+                                     ' The log of the invoices made.
+                                     f.DialogResult = System.Windows.Forms.DialogResult.OK
+                                     f.Close()
+                                     Return
+                                 End If
+                                 Dim dt As DataTable = DirectCast(Control(Of Cyrinex.Expertis.Engine.UI.Grid)(f, "jngDatos").DataSource, DataTable)
+                                 propuesta = dt.Rows.Count
+                                 For Each dr As DataRow In dt.Rows
+                                     dr("SuFactura") = su
+                                     dr("SuFechaFactura") = Today
+                                 Next
+                                 Control(Of Cyrinex.Expertis.Engine.UI.Button)(f, "cmbOK").PerformClick()
+                             End Sub)
             Assert.AreEqual(1, propuesta, "Una factura propuesta")
 
             Dim fl As DataRow = LineaFactura(linea("IDLineaAlbaran"))

@@ -123,12 +123,12 @@
             form.Grid.CheckRecord(Pantallas.Columna(form.Grid, "IDOferta").IndexOf(id))
             Dim accion As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Generación de Pedidos de Compra a Proveedores")
             ' Yes to generating the orders; No to opening the order made (the order screen is another part's).
-            Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
-                                Function(texto) If(texto.StartsWith("Se generarán"), System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.No),
-                                Sub(f)
-                                    f.DialogResult = System.Windows.Forms.DialogResult.OK
-                                    f.Close()
-                                End Sub)
+            Ayudas.Responder(Sub() accion.ActionSub.Invoke(),
+                             Function(texto) If(texto.StartsWith("Se generarán"), System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.No),
+                             Sub(f)
+                                 f.DialogResult = System.Windows.Forms.DialogResult.OK
+                                 f.Close()
+                             End Sub)
 
             Dim idPedido As Object = New OfertaCabecera().SelOnPrimaryKey(id).Rows(0)("IDPedido")
             Assert.IsFalse(IsDBNull(idPedido), "La oferta no guarda su pedido")

@@ -1,9 +1,9 @@
 ''' <summary>
-''' What the fixed-asset screen tests share: the controls of a form by name, the values of a grid's column,
-''' the modal dialogs an action opens (answered as a user would), and the closing of the programs a
-''' test opened.
+''' What the screen tests share, in the shape the stock, treasury, fixed-asset and purchase tests use:
+''' the controls of a form by name, the values of a grid's column, the modal dialogs an action opens
+''' (answered as a user would), and the closing of the programs a test opened.
 ''' </summary>
-Friend NotInheritable Class Ayudas
+Public NotInheritable Class Ayudas
 
     Public Shared Function Control(Of T As System.Windows.Forms.Control)(ByVal form As Form, ByVal nombre As String) As T
         Return DirectCast(form.Controls.Find(nombre, True)(0), T)
@@ -27,15 +27,20 @@ Friend NotInheritable Class Ayudas
 
     ''' <summary>
     ''' Runs the action and answers each modal dialog it opens with what <paramref name="respuesta"/>
-    ''' gives for its text (a message box's text, else the dialog's title); the texts, in order.
+    ''' gives for its text (a message box's text, else the dialog's title), or lets the program's own
+    ''' dialogs be worked by <paramref name="dialogo"/> (it closes them as the user would); the texts, in order.
     ''' </summary>
-    Public Shared Function Responder(ByVal accion As System.Action, ByVal respuesta As Func(Of String, DialogResult)) As List(Of String)
+    Public Shared Function Responder(ByVal accion As System.Action, ByVal respuesta As Func(Of String, DialogResult), Optional ByVal dialogo As System.Action(Of Form) = Nothing) As List(Of String)
         Dim textos As New List(Of String)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If Not f.Modal OrElse Not f.Visible Then Continue For
                                        Dim campo As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       If campo Is Nothing AndAlso dialogo IsNot Nothing Then
+                                           dialogo(f)
+                                           Continue For
+                                       End If
                                        Dim texto As String = If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text)
                                        textos.Add(texto)
                                        f.DialogResult = respuesta(texto)

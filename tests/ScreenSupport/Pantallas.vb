@@ -1,10 +1,9 @@
 ''' <summary>
-''' What the sales screen tests share (issue 13's screens 028, 105, 115, 205, 222): the controls and
-''' fields of a form by name, the values of a grid's column, the modal dialogs an action opens
-''' (answered as a user would), the form's commands and actions, and the closing of the programs a
-''' test opened.
+''' What the screen tests share: the controls and fields of a form by name, the values of a grid's
+''' column, the modal dialogs an action opens (answered as a user would), the form's commands and
+''' actions, a value typed into a box and left, and the closing of the programs a test opened.
 ''' </summary>
-Friend NotInheritable Class Pantallas
+Public NotInheritable Class Pantallas
 
     Public Shared Function Control(Of T As System.Windows.Forms.Control)(ByVal form As Form, ByVal nombre As String) As T
         Return DirectCast(form.Controls.Find(nombre, True)(0), T)
@@ -65,6 +64,11 @@ Friend NotInheritable Class Pantallas
         Return Responder(accion, Function(f As Form, texto As String) respuesta)
     End Function
 
+    ''' <summary>Runs the action answering each modal dialog it opens with OK; the texts they showed.</summary>
+    Public Shared Function Responder(ByVal accion As System.Action) As List(Of String)
+        Return Responder(accion, DialogResult.OK)
+    End Function
+
     ''' <summary>The program of the menu with this alias, opened as its menu item opens it; a message its opening shows fails the test.</summary>
     Public Shared Function Abrir(ByVal [alias] As String) As Form
         Dim form As Form = Nothing
@@ -116,6 +120,16 @@ Friend NotInheritable Class Pantallas
     Public Shared Sub Cerrar()
         Responder(Sub() ShellSession.CloseForms(),
                   Function(f As Form, texto As String) If(texto IsNot Nothing AndAlso texto.Contains("guardar"), DialogResult.No, DialogResult.Yes))
+    End Sub
+
+    ''' <summary>Leaves a box as a user does after typing in it: its Validating and Validated run.</summary>
+    Public Shared Sub Salir(ByVal control As System.Windows.Forms.Control)
+        Dim t As Type = GetType(System.Windows.Forms.Control)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim e As New System.ComponentModel.CancelEventArgs
+        t.GetMethod("OnValidating", flags).Invoke(control, New Object() {e})
+        If Not e.Cancel Then t.GetMethod("OnValidated", flags).Invoke(control, New Object() {EventArgs.Empty})
+        Application.DoEvents()
     End Sub
 
 End Class
