@@ -128,4 +128,25 @@ Public Enum RecordsState
     NoExistRecord = Initialize
     EditRecord = Saved
     Adding = [New]
+    EditNew = [New] ' the EDI orders query's (035) new record
+    ' The configurator's evaluator (017): not yet shown (Uninitialized), a record shown to be read (Read).
+    Uninitialized = Initialize
+    Read = Saved
+    ' ... and the customs invoices' screen (187): its grids edited (Modifying), and saved (DataSaved).
+    Modifying = Modified
+    DataSaved = Saved
+    ' The sales order screen (047): an existing order shown (Selected), a new one (AddingRecord), and one
+    ' being deleted (Deleting).
+    Selected = Saved
+    AddingRecord = [New]
+    Deleting = Deleted
+    ' The sales invoice screen (032): a new invoice being edited (EditingNewRecord).
+    EditingNewRecord = [New]
+    ' ... and the sales invoice marks (142 ActFacVen): its rows changed and not saved yet (OnModify).
+    OnModify = Modified
+    ' The sales delivery note screen (002): a record shown being edited (Update), a new one (CreatingNew),
+    ' and one deleted (DeletedNavigating).
+    Update = Modified
+    CreatingNew = [New]
+    DeletedNavigating = Deleted
 End Enum

@@ -159,6 +159,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The configurator's names: assigning a value, and (new) a calculation.
         tpAccionAsignar = AsignarCampo
         Calculo = 1
+        ' The configurator screens' names (017): changing a field of a route operation (Cambiar) or adding a
+        ' calculated amount to it (Anadir); changing the quantity or waste of a structure line (ModificarCampo,
+        ' the structure actions' TipoAccion.ModificarCantidades that 140 applies).
+        ModificarCampo = 3
+        Cambiar = AsignarCampo
+        Anadir = Calculo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -442,6 +448,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoCondicionAccion
         Estructura
         Ruta
+        ' The evaluator screen's names (017).
+        eCondicionEstructura = Estructura
+        eCondicionRuta = Ruta
     End Enum
 End Namespace
 
@@ -559,6 +568,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumTCAsientoRegularizacionDivisa = tcRegularizacionDivisa
         PrcContabOFControl = eTipoContabOFControl
         PrcContabACProvision = tcACProvision
+        ' The sales delivery note screen's (002) name of its lines' posting.
+        VentaAlbaran = tcAlbaranVenta
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -655,6 +666,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         FacturaSimplificada = tdTicket
         Factura = tdFactura
         Albaran = 2
+        ' The EDI integration's log (035): the sales programmes and the sales orders it created.
+        PedidoVenta = enumTipoDocumentoCreado.ProgramaVenta
+        Pedidos = enumTipoDocumentoCreado.PedidoVenta
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -671,6 +685,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AlbaranVentaAlquiler
         ProgramaVenta
         Articulo
+        ' The EDI integration's (208) names of the sales programmes it creates.
+        Programa = ProgramaVenta
+        Programa_Venta = ProgramaVenta
         ' The purchase offers query's name for the purchase orders it creates, and the purchase
         ' invoicing's for the invoices it creates.
         Pedido = PedidoCompra
@@ -682,6 +699,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         FactureVenta = FacturaVenta
         ' ... and the promotions' invoicing (043).
         TipoFacturacion = FacturaVenta
+        ' The distributors' credit notes (002) are sales delivery notes.
+        AlbaranVentaAbono = AlbaranVenta
+        ' ... and the components' work orders (045).
+        OrdenDeFabricacion = OrdenFabricacion
 
     End Enum
 End Namespace
@@ -708,6 +729,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Accion = AccionEstructura
         AccionCondicionada = 5
         Formula = 6
+        ' The evaluator screen's names (017).
+        eCaracteristica = Caracteristica
+        eCondicionEstructura = CondicionEstructura
+        eCondicionRuta = CondicionRuta
+        eAccionEstructura = AccionEstructura
+        eAccionRuta = AccionRuta
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -952,6 +979,16 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         SalidaVenta = tmSalAlbaranVenta
         InventarioCierre = 14
         CambioTurno = 15
+        ' The work order screens' names (045): material issued to an order (as a sale leaves stock) or
+        ' returned from it (as a purchase enters it), consumed by a report, and its output.
+        VENTA = tmSalAlbaranVenta
+        COMPRA = tmEntAlbaranCompra
+        Consumo_LoteFabricacion = tmSalFabrica
+        ImputarOrden = tmSalFabrica
+        Entrada_Produccion = tmEntFabrica
+        ' The closing's movement detail (014): corrections and stock adjustments.
+        Correccion = tmCorreccion
+        AjusteStock = tmEntAjuste
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1058,6 +1095,35 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         CampaniaCliente = ExpProgramas
         SCTRANS = SolicitudTransferencia
         NecesidadTrans = ExpSolicitudTransferencia
+        ' The production planning screens' (050) names: a document of the origin and its lines
+        ' (works, manufacturing and work orders, sales orders, forecasts, programmes, transfer
+        ' requests), and the planned origins of the MRP adjustments (planned and planned-total).
+        ObraMantenimiento = Obras
+        LineaObraAutomatica = ExpObras
+        LineaOrdenFabricacionAutomatica = ExpOrdenes
+        OrdenTrabajo = Mnto
+        LineaOrdenTrabajo = ExpMnto
+        Pedido = Pedidos
+        LineaPedido = ExpPedidos
+        LineaPrevisiones = ExpPrevisiones
+        Programacion = Programas
+        LineaProgramacion = ExpProgramas
+        SolicitudDeTraslado = SolicitudTransferencia
+        LineaSolicitudDeTraslado = ExpSolicitudTransferencia
+        PlanificadoPRMO = Obras
+        PlanificadoTotalRealPRMO = ExpObras
+        PlanificadoPedido = ComprasenCurso
+        PlanificadoPRRT = Ordenes
+        PlanificadoTotalRealPRRT = ExpOrdenes
+        OrdenTrabajoPlanificadoPRCO = Mnto
+        OrdenTrabajoPlanificadoTotalRealPRCO = ExpMnto
+        PlanificadoInformeColocacion = Pedidos
+        PlanificadoTotalRealInformeColocacion = ExpPedidos
+        PlanificadoSolicitud = SolicitudCompra
+        PlanificadoPrevision = Previsiones
+        PlanificadoTotalRealPrevision = ExpPrevisiones
+        PlanificadoProgramacion = Programas
+        PlanificadoTotalRealProgramacion = ExpProgramas
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1226,6 +1292,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tvAccionDato = ValorFijo
         Valor = ValorFijo
         tvAccionFormula = Formula
+        ' The structure and route screens' names (017) of a value typed in, not a formula.
+        Literal = ValorFijo
+        No = ValorFijo
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1257,6 +1326,17 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         vediCantidad
         vediAcumula
         vediAmbas
+        ' The EDI screens' (035) and the integration's (208) names: no check, the last delivery note,
+        ' the quantity, the accumulated quantity (checked by its quantity), both.
+        NoVerificar = vediSinVerificar
+        Ultimo_Albaran = vediUltimoAlb
+        Total_acumulado = vediCantidad
+        Total_acumulado_retrasado = vediAcumula
+        Ambos_Criterios = vediAmbas
+        VerificarAlbaran = vediUltimoAlb
+        VerificarCantidad = vediCantidad
+        VerificarFecha = vediAcumula
+        Actualizar = vediAmbas
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1327,6 +1407,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The purchase delivery note stock update's (111) names for a line not yet in stock.
         NoActualizado = aclNoActualizado
         SinActualizar = aclNoActualizado
+        ' The structure control query's names (045): a line in stock, one not yet, one whose item
+        ' keeps no stock.
+        Ubicada = aclActualizado
+        NoUbicada = aclNoActualizado
+        SinGestionDeStock = aclSinGestion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1377,6 +1462,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Facturado = avcFacturado
         Aparcado = 4
         RevAnticipo = 5
+        ' The sales delivery note screen's (002) names: invoiced (Factura), partly invoiced, a service note.
+        Factura = avcFacturado
+        ParcialFacturado = avcParcFacturado
+        Servicio = 6
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1390,6 +1479,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumavlEstadoCompletamenteFacturado = avlFacturado
         ' The permanent inventory's sales posting (039): a line not yet invoiced.
         Pendiente = avlNoFacturado
+        ' The sales delivery note screen's (002) names: invoiced, partly invoiced, a POS note and one pending in the POS.
+        Facturado = avlFacturado
+        Parcial = avlParcFacturado
+        ParcialFacturado = avlParcFacturado
+        enumAvlTPV = 3
+        enumAvlPendienteTPV = 4
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1423,6 +1518,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Propio = 5
         Recibido = 6
         Averiados = 7
+        ' The sales delivery note screen's (002) names: a line whose stock has moved (Preparado, EnAlmacen),
+        ' one still to move (Reservado: its serials are picked then), pending the deposit's confirmation,
+        ' and an inventory difference pending or regularized.
+        Preparado = avlActualizado
+        EnAlmacen = avlActualizado
+        Reservado = avlNoActualizado
+        Pendte_Conf = 8
+        DiferenciaInventarioPendiente = 9
+        DiferenciaInventarioRegularizada = 10
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1445,6 +1549,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         LineaPagoTPV = 7
         ' The purchase order screen's (046) child line of an order's history (shown in its own style).
         LineaHistoricoPedidosAlbaran = 8
+        ' The sales delivery note screen's (002) names: the child lines of a kit (Total, KitTotal), a
+        ' grouping line and a shipping line.
+        Total = avlComponente
+        KitTotal = avlKit
+        Agrupacion = 9
+        Expediciones = 10
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1574,6 +1684,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cdEnvio = cdDireccionEnvio
         DireccionDeEnvio = cdDireccionEnvio
         cdDireccionClienteEnvioObra = cdDireccionEnvio
+        ' The sales order screen's (047) names: the shipping (At, DirEnvio) and invoicing addresses.
+        At = cdDireccionEnvio
+        DirEnvio = cdDireccionEnvio
+        DirFactura = cdDireccionFactura
+        ' The sales delivery note screen's (002) names of the invoice address.
+        Facturacion = cdDireccionFactura
+        Facturación = cdDireccionFactura
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1652,6 +1769,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumfccEstado
         fccNoContabilizado
         fccContabilizado
+        Pendiente = fccNoContabilizado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1674,6 +1792,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumfvcEstado
         fvcNoContabilizado
         fvcContabilizado
+        enumfvcEstContabilizado = fvcContabilizado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1935,6 +2054,22 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Fabricada = 10
         Regularizada = 11
         Cerrada = 12
+        ' The work order screens' names (045): a new order (PorEmpezar, Propuesta), the state lists of
+        ' the factory situation queries, one started and partly made, one made or ended, one stopped.
+        PorEmpezar = ofePlanificada
+        Propuesta = ofePlanificada
+        EnumOFPlanificada = ofePlanificada
+        EnumOFNoIniciada = ofeProgramada
+        EnumOFLanzada = ofeLanzada
+        EnumOFEnProceso = ofeIniciada
+        EnCurso = ofeIniciada
+        ParcialmenteTerminada = ofeIniciada
+        Terminado = ofeTerminada
+        Finalizada = ofeTerminada
+        enumOFFinalizada = ofeTerminada
+        enumfabCancelado = ofeOfAnulada
+        Parada = Suspendida
+        OFFabricada = Fabricada
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1984,6 +2119,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         SalidaUltimaOperacion = ofsUltimaOperacion
         SalidaMaterialConParteControl = ofsOperacionEstructura
         SalidaPrimeraOperacionConLoteCompleto = ofsOfCompleta
+        ' The material voucher's name (045) for components issued through a voucher.
+        Material = ofsValeMaterial
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1991,6 +2128,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ofTodos
         ofDescuentoMateriales
         ofProductoTerminado
+        ' The structure control query's names (045): every line, those with a stock movement, those
+        ' still without one.
+        All = ofTodos
+        Movimientos = ofDescuentoMateriales
+        PendienteMovimentar = ofProductoTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2016,6 +2158,24 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ofConsultaConsumo = 9
         ofDirecta = 10
         ofPresupuesto = 11
+        ' The work order screens' names (045) of an origin: a sales order, another order (its
+        ' components), the stock (a warehouse), a forecast, a project, a work order of maintenance,
+        ' a programme and a transfer request.
+        Pedido = ofoPedidoVenta
+        ofoPedido = ofoPedidoVenta
+        ofoAlmacen = ofoStockPuntoPedido
+        Orden = ofoExplosionOrden
+        ofoOrden = ofoExplosionOrden
+        Componentes = ofoExplosionOrden
+        Prevision = ofoPrevisionVenta
+        ofoPrevision = ofoPrevisionVenta
+        Obra = ofoObra
+        OT = ofoMantenimiento
+        ofoOT = ofoMantenimiento
+        Programa = ofoPrograma
+        ofoProgramaFabricacion = ofoPrograma
+        SolicitudTransferencia = ofoSolicitudTransferencia
+        ofoSolicitudTrabajo = ofoSolicitudTransferencia
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -124,6 +124,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         No_Contabilizado = 0
         Ninguno = 0
         Pendiente = 0
+        Registrado = 0
         Contabilizado = 1
         Si = 1
         SiContabilizado = 1
@@ -169,6 +170,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Históricos = 28
         ' Names the journal screens (023) use for these members.
         Sin = NoContabilizado
+        ' The sales delivery note screen's (002) names.
+        ssNo = 0
+        ssSi = 1
     End Enum
 
     ''' <summary>Posting state of a collection (tbCobro.Contabilizado).</summary>
@@ -232,6 +236,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         [True] = 1
         ' The item queries' name for either (no filter).
         Indiferente = NoInicializado
+        SinEstablecer = NoInicializado ' the EDI delivery notes' (035) filter left off
         ' ... and the purchase offers query's (the yes/no filters left off).
         NoIndefinido = NoInicializado
         ' ... and the fixed-asset queries' (037: location, purchase invoice investments).
@@ -249,6 +254,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' ... and the purchase statistics' (215: the group-company filter left off).
         NoDefined = NoInicializado
         Sin_Valor = NoInicializado
+        ' ... and the sales statistics' (142: no filter).
+        Null = NoInicializado : NotSet = NoInicializado
         ' ... and the customers' risk and block query's (115: no filter).
         None = NoInicializado
         Falso = No
@@ -286,6 +293,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enmNo = No
         daSI = Si
         enmYes = Si
+        ' The sales screens' (002) names: Sí, and NoDefinido (either).
+        Sí = Si
+        NoDefinido = NoInicializado
     End Enum
 
     ''' <summary>Situation of a collection (tbCobro.Situacion).</summary>

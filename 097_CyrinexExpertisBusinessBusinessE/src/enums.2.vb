@@ -174,6 +174,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         stkRCStockNegativo
         stkRCError
         stkRCPasoTerminado
+        ' The inventory closing screens' (014) names of the proposal's results.
+        [Error] = stkRCError
+        CorrectoPropuesta = stkRCPasoTerminado
+        NegStockFisico = stkRCStockNegativo
+        NegPrecio = stkRCPrecioCeroNegativo
     End Enum
 
     Public Enum enumpclEstado
@@ -183,6 +188,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         pclCerrado
         ' The availability screen's name for a line closed before it was received in full.
         Anulado = pclCerrado
+        ' The sales order screen's (047) names for its line states partly served and served (same values).
+        enumpvlEstadoParcialmenteServido = pclparcservido
+        enumpvlEstadoServido = pclservido
         ' The order receipt screen's (214) names: an order issued or sent (nothing received yet),
         ' partly received, and closed.
         Emitido = pclpedido
@@ -211,6 +219,14 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The POS orders query's names: a line attended (served) and one cancelled (closed).
         Atendido = pvlServido
         Anulado = pvlCerrado
+        ' The sales order screen's (047) names: a line partly served or served in full, and the lines still open (pending, not processed).
+        pvlParcialmenteServido = pvlParcServido
+        ParcialEntregado = pvlParcServido
+        Finalizada = pvlServido
+        enumpvlEstadoPendienteAprobación = pvlPedido
+        enumpvlEstadoSinTramitar = pvlPedido
+        PvlPendiente = pvlPedido
+        Pendiente = pvlPedido ' the EDI order detail's (035) name of a line still open
     End Enum
 
     Public Enum enumpvcEstado
@@ -250,6 +266,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tacPPIngreso = Diario
         General = Diario
         Libre = AsientoNuevo
+        CInventarioAnalitica = AsientoNuevo ' The stock regularisation's simulated entry (014).
         Analitica = AsientoNuevo
     End Enum
 
@@ -303,6 +320,22 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Valor_medio__Congelado_ = taPrecioMedio
         ' The stock price update's name for the standard price.
         PrecioEstandar = taPrecioEstandar
+        ' The inventory closing screens' (014) names: the closing grid, its movement detail and the new criterion dialog; None: no criterion chosen.
+        ActualAvg = taPrecioEstandar
+        StockFIFO = taPrecioFIFOFecha
+        FIFO = taPrecioFIFOMvto
+        PrecioMedio = taPrecioMedio
+        UltimoPrecio = taPrecioUltCompra
+        None = -1
+        Estandar = taPrecioEstandar
+        FIFOFecha = taPrecioFIFOFecha
+        FIFOMvto = taPrecioFIFOMvto
+        Ultimo = taPrecioUltCompra
+        taCosteNormal = taPrecioEstandar
+        taFIFO = taPrecioFIFOFecha
+        taLIFO = taPrecioFIFOMvto
+        taPrecioMedioPonderado = taPrecioMedio
+        taManual = taPrecioUltCompra
     End Enum
 
     ''' <summary>
@@ -324,6 +357,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         taPrecioFIFOMvto
         taPrecioMedio
         taPrecioStockFecha
+        ' The inventory closing screens' (014) names of the detail views (Inventario: the stock at the date).
+        FIFOFecha = taPrecioFIFOFecha
+        FIFOMvto = taPrecioFIFOMvto
+        PrecioMedio = taPrecioMedio
+        StockFecha = taPrecioStockFecha
+        Inventario = taPrecioStockFecha
     End Enum
 
     Public Enum enumpdTipoDireccion
@@ -421,6 +460,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         rSi
         ' The route screens' name for always controlled.
         CPSiempre = rSi
+        ' The production reports' name (045) for an operation whose reports are still to be made.
+        Pendiente = rSi
     End Enum
 
 
@@ -568,6 +609,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         trOperacion = trInterna
         SubContratación = trExterna
         Mecanizado = 2
+        ' The work order screens' names (045) for an operation done in house.
+        trInterno = trInterna
+        Produccion = trInterna
+        OPEscandallo = trInterna
     End Enum
 
     Public Enum enumtvcEstadoTransporte
@@ -591,6 +636,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpClienteTipoFamiliaSubFamiliaFormato
         ' The purchase planning's launch (048): forecasts by customer.
         tpTipoPrevisionCliente = tpPorCliente
+        ' The production planning's launch (050): the finished items' forecasts, by item.
+        Prevision = tpPorArticulo
+        Terminados = tpPorArticulo
     End Enum
 
     Public Enum enumpcEstadoPrograma

@@ -60,7 +60,7 @@ Public Class EDIError
         Dim oBE As New EDIError
         Dim dtErrores As DataTable
 
-        dtErrores = oBE.Filter(Nothing, Nothing, Nothing)
+        dtErrores = oBE.Filter(CStr(Nothing), Nothing, Nothing)
 
         ' Deletes whatever Filter returns with no arguments; a Nothing result skips the
         ' delete.

@@ -65,7 +65,7 @@ Public Class PrcCrearProgramaVenta
     ''' </summary>
     <Task()> Public Shared Sub AsignarIdentificadorPrograma(ByVal doc As DocumentoProgramaVenta, ByVal services As ServiceProvider)
         'Obtener identificador de programa de venta
-        If doc.HeaderRow.RowState = DataRowState.Added Then ProcessServer.ExecuteTask(Of DataRow)(AddressOf ProgramaCabecera.AsignarClave, doc.HeaderRow, services)
+        If doc.HeaderRow.RowState = DataRowState.Added Then ProcessServer.ExecuteTask(Of DataRow)(AddressOf ProgramaCabecera.AsignarIdentificador, doc.HeaderRow, services)
     End Sub
 
 #End Region
@@ -94,7 +94,7 @@ Public Class PrcCrearProgramaVenta
         For Each dr In dtDatos.Rows
             dr1 = dtLinea.NewRow
             dtLinea.Rows.Add(dr1)
-            ProcessServer.ExecuteTask(Of DataRow)(AddressOf Negocio.ProgramaLinea.AsignarClave, dr1, services)
+            ProcessServer.ExecuteTask(Of DataRow)(AddressOf Negocio.ProgramaLinea.AsignarIdentificador, dr1, services)
             ProcessServer.ExecuteTask(Of DataRow)(AddressOf Negocio.ProgramaLinea.AsignarValoresPredeterminados, dr1, services)
 
             Dim ctx As New BusinessData
@@ -133,7 +133,7 @@ Public Class PrcCrearProgramaVenta
         If Length(doc.HeaderRow("IDMoneda")) > 0 Then
             Dim datos As New Moneda.DatosObtenerMoneda
             datos.IDMoneda = doc.HeaderRow("IDMoneda")
-            moneda = ProcessServer.ExecuteTask(Of Moneda.DatosObtenerMoneda, MonedaInfo)(AddressOf Moneda.ObtenerMoneda, datos, services)
+            moneda = ProcessServer.ExecuteTask(Of Moneda.DatosObtenerMoneda, MonedaInfo)(AddressOf Business.General.Moneda.ObtenerMoneda, datos, services)
 
             If Not moneda Is Nothing Then
                 Dim LinDto As DataRow
