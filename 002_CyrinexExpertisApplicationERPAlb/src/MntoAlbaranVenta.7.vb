@@ -146,7 +146,7 @@ Partial Public Class MntoAlbaranVenta
     End Sub
 
     Private Sub CargarSearchOfertaComercialDetalle()
-        Dim Dtm As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("vFrmOfertaComercialDetalle", Nothing, Nothing, Nothing, False, False)
+        Dim Dtm As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("vFrmOfertaComercialDetalle", New Filter, Nothing, Nothing, False, False)
         ' The search opens only when vFrmOfertaComercialDetalle has rows, and the field is cleared
         ' right after Open.
         If Not Dtm Is Nothing AndAlso Dtm.Rows.Count > 0 Then

@@ -164,10 +164,14 @@ Partial Public Class CFControl
     End Property
 
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden), Browsable(False)> _
-    Public ReadOnly Property CanPaint() As Boolean
+    Public Property CanPaint() As Boolean
         Get
             Return mCanPaint
         End Get
+        Set(ByVal Value As Boolean)
+            ' Set by a screen while it fills the control (062 frmVisor), read back by it.
+            mCanPaint = Value
+        End Set
     End Property
 
     Public ReadOnly Property SelectedRow() As Int32

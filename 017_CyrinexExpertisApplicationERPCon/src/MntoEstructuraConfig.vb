@@ -455,7 +455,7 @@ Public Class MntoEstructuraConfig
                     oGrid.Columns("Valor").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.None
                 Else
                     oGrid.Columns("Valor").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.AutoEdit
-                    oGrid.AdvSearchColumns.Add("CfgMaestroFormula", "valor", "IDformula", Nothing)
+                    oGrid.AdvSearchColumns.Add("CfgMaestroFormula", "valor", "IDformula")
                 End If
 
         End Select

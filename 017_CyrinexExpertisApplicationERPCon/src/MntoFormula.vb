@@ -378,7 +378,7 @@ Partial Public Class MntoFormula
     Private Sub EditorFormula1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditorFormula1.LostFocus
         ' The body is written back only when it differs, so an unchanged body leaves the
         ' current row untouched.
-        If (EditorFormula1.Formula & String.Empty <> CurrentRow("Formula") & String.Empty) Then
+        If CurrentRow IsNot Nothing AndAlso (EditorFormula1.Formula & String.Empty <> CurrentRow("Formula") & String.Empty) Then
             CurrentRow("Formula") = (EditorFormula1.Formula & String.Empty)
         End If
     End Sub

@@ -384,7 +384,7 @@ Public Class MntoRutaConfig
                         .Columns("Valor").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.NoButton
                     Else
                         .Columns("Valor").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Ellipsis
-                        .AdvSearchColumns.Add("CfgMaestroFormula", "valor", "IDformula", Nothing)
+                        .AdvSearchColumns.Add("CfgMaestroFormula", "valor", "IDformula")
                     End If
             End Select
         End With

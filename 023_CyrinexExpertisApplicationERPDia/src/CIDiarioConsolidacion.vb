@@ -158,7 +158,7 @@ Public Class CIDiarioConsolidacion
                 OrElse [Global].Length(FwiEmpresaConsolidacion.Text) > 0 _
                 OrElse [Global].Length(fwiEjercicioConsolidacion.Text) > 0 Then
 
-                Dim fil1 As New Filter(FilterUnionOperator.And)
+                Dim fil1 As New Filter(FilterUnionOperator.Or)
                 ' A Guid set to Nothing is Guid.Empty, so "no selection" and an empty Guid both
                 ' skip the company condition below.
                 Dim aux2 As Guid = Nothing
@@ -185,7 +185,7 @@ Public Class CIDiarioConsolidacion
                 e.Cancel = True
             End If
         Else
-            Dim fil As New Filter(FilterUnionOperator.And)
+            Dim fil As New Filter(FilterUnionOperator.Or)
             ' FilterClearing sets this combo to DBNull.Value, and CType of DBNull to Guid throws
             ' InvalidCastException, so DBNull is excluded before the cast below.
             If Not IsDBNull(FwiEmpresaConsolidacion.Value) Then

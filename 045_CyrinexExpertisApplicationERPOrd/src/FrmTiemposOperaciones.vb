@@ -83,7 +83,7 @@ Public Class FrmTiemposOperaciones
     Private Sub CargaFormulario()
         Dim Ruta As New OrdenRuta
         Dim EjerAct As New EjercicioContable
-        If Length(StrEjerAct) = 0 Then StrEjerAct = ExecuteTask(Of Date, String)(AddressOf EjercicioContable.Predeterminado, Today.Date)
+        If Length(StrEjerAct) = 0 Then StrEjerAct = ExpertisApp.ExecuteTask(Of Date, String)(AddressOf EjercicioContable.Predeterminado, Today.Date)
 
         DtRuta = Ruta.SelOnPrimaryKey(LngIDOrdenRuta)
         If DtRuta IsNot Nothing AndAlso DtRuta.Rows.Count > 0 Then
@@ -297,14 +297,14 @@ Public Class FrmTiemposOperaciones
             (Length(CmbUdTiempo.Value) = 0 Or Length(CmbUdTiempoEjec.Value) = 0 Or Length(CmbUdTiempoPrep.Value) = 0) Then
 
             BlnExiste = True
-            ExpertisApp.GenerateMessage("La Ud. Tiempo Preparación, la Ud. Tiempo Ejecución y la Ud. Tiempo  son obligatorias.", , MessageBoxIcon.Warning)
+            ExpertisApp.GenerateMessage("La Ud. Tiempo Preparación, la Ud. Tiempo Ejecución y la Ud. Tiempo  son obligatorias.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
         If Not BlnExiste Then
             Dim Oper As New OrdenRuta
             ' The row is saved before the reschedule, which receives only the order ID.
             Oper.Update(DtRuta)
-            ExecuteTask(Of Integer)(AddressOf Cyrinex.Expertis.Business.Produccion.OrdenRuta.RecalcularProgramacionOrden, CInt(DtRuta.Rows(0).Item("IDOrden")))
+            ExpertisApp.ExecuteTask(Of Integer)(AddressOf Cyrinex.Expertis.Business.Produccion.OrdenRuta.RecalcularProgramacionOrden, CInt(DtRuta.Rows(0).Item("IDOrden")))
             Me.DialogResult = DialogResult.OK
         End If
     End Sub

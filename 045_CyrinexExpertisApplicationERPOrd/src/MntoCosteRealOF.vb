@@ -63,7 +63,7 @@ Public Class MntoCosteRealOF
         Dim Total As Double
         ' An empty fabricated quantity leaves cantidad at 0, and the per-unit totals then stay 0
         ' rather than dividing by zero.
-        If Microsoft.VisualBasic.Len(TxtQFabricada.Value) > 0 Then cantidad = TxtQFabricada.Value
+        If Length(TxtQFabricada.Value) > 0 Then cantidad = TxtQFabricada.Value
         NtbTotalMatOF.Value = 0
         NtbTotalMatUd.Value = 0
         NtbTotalOpeOF.Value = 0
@@ -106,8 +106,8 @@ Public Class MntoCosteRealOF
     ''' </summary>
     Private Sub Analisis()
         mAnalisis.Clear()
-        Dim oAnalisis As Cyrinex.Expertis.Business.Produccion.Analisis
-        oAnalisis = ExpertisApp.ExecuteTask(Of Integer, Cyrinex.Expertis.Business.Produccion.Analisis)(AddressOf Cyrinex.Expertis.Business.Produccion.OrdenFabricacion.AnalisisDeCostes, CInt(CurrentRow("IDOrden")))
+        Dim oAnalisis As Cyrinex.Lornezo.Business.Produccion.Analisis
+        oAnalisis = ExpertisApp.ExecuteTask(Of Integer, Cyrinex.Lornezo.Business.Produccion.Analisis)(AddressOf Cyrinex.Expertis.Business.Produccion.OrdenFabricacion.AnalisisDeCostes, CInt(CurrentRow("IDOrden")))
         If Not oAnalisis Is Nothing Then
             If Not oAnalisis.Real Is Nothing Then
                 NuevoDataRowAnalisis("Materiales:", CStr(oAnalisis.Std.PorcentajeMat), CStr(oAnalisis.Std.CosteMat), CStr(oAnalisis.Ultimo.PorcentajeMat), CStr(oAnalisis.Ultimo.CosteMat), CStr(oAnalisis.Real.PorcentajeMat), CStr(oAnalisis.Real.CosteMat), CStr(oAnalisis.DesviacionRealStd.CosteMat), CStr(oAnalisis.DesviacionRealStd.PorcentajeMat), CStr(oAnalisis.DesviacionRealUltimo.CosteMat), CStr(oAnalisis.DesviacionRealUltimo.PorcentajeMat))

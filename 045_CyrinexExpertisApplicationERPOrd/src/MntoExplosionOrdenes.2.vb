@@ -184,16 +184,16 @@ Partial Public Class MntoExplosionOrdenes
         NDataOrdenNodo.Row = Nothing
 
         If Length(txtIDOF.Text) > 0 Then
-            Dim oWork As New Business.Produccion.OrdenFabricacionOrigen
-            Dim oDatosOrigenes As New Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes
+            Dim oWork As New Lornezo.Business.Produccion.OrdenFabricacionOrigen
+            Dim oDatosOrigenes As New Lornezo.Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes
             oDatosOrigenes.IDOrden = CurrentRow("IDOrden")
             ' False asks ObtenerOrigenes for the explosion of the current order. The implosion
             ' call passes True with the chosen origin order.
             oDatosOrigenes.Implosion = False
 
             'Obtenemos el origen de la orden
-            Dim oDtOrigen As DataTable = ExpertisApp.ExecuteTask(Of Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes, DataTable) _
-                (AddressOf Business.Produccion.OrdenFabricacionOrigen.ObtenerOrigenes, oDatosOrigenes)
+            Dim oDtOrigen As DataTable = ExpertisApp.ExecuteTask(Of Lornezo.Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes, DataTable) _
+                (AddressOf Lornezo.Business.Produccion.OrdenFabricacionOrigen.ObtenerOrigenes, oDatosOrigenes)
 
             If Not oDtOrigen Is Nothing AndAlso oDtOrigen.Rows.Count > 0 Then
 
@@ -259,14 +259,14 @@ Partial Public Class MntoExplosionOrdenes
         ' Nothing is drawn until an origin order is chosen, and the tree is already cleared
         ' above.
         If Length(AdvOFOrigenImplosion.Value) > 0 Then
-            Dim oWork As New Business.Produccion.OrdenFabricacionOrigen
-            Dim oDatosOrigenes As New Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes
+            Dim oWork As New Lornezo.Business.Produccion.OrdenFabricacionOrigen
+            Dim oDatosOrigenes As New Lornezo.Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes
             oDatosOrigenes.IDOrden = AdvOFOrigenImplosion.Value
             oDatosOrigenes.Implosion = True
 
             'Obtenemos el origen de la orden
-            Dim oDtOrigen As DataTable = ExpertisApp.ExecuteTask(Of Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes, DataTable) _
-                (AddressOf Business.Produccion.OrdenFabricacionOrigen.ObtenerOrigenes, oDatosOrigenes)
+            Dim oDtOrigen As DataTable = ExpertisApp.ExecuteTask(Of Lornezo.Business.Produccion.OrdenFabricacionOrigen.DatosObtOrigenes, DataTable) _
+                (AddressOf Lornezo.Business.Produccion.OrdenFabricacionOrigen.ObtenerOrigenes, oDatosOrigenes)
 
             If Not oDtOrigen Is Nothing AndAlso oDtOrigen.Rows.Count > 0 Then
 

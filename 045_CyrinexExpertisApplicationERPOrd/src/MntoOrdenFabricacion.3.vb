@@ -60,11 +60,14 @@ Partial Public Class MntoOrdenFabricacion
         Me.FormActions.Add("Generar control de proceso", New ActionProcedure(AddressOf AccionGenerarControlProceso), ExpertisApp.GetIcon("gear_preferences.ico"))
         ' The warehouse actions exist only under warehouse management, so ExecuteActions has no
         ' entry for cnGENERAR_OP_BODEGA otherwise.
+#If BODEGA Then
+        ' The winery's actions join with the winery parts (064/005), which this program does not hold.
         If Me.mGestionBodega Then
             Me.AddSeparator()
             Me.FormActions.Add(cnGENERAR_OP_BODEGA, New ActionProcedure(AddressOf AccionGenerarOpBodega), ExpertisApp.GetIcon("data_replace.ico"))
             Me.FormActions.Add("Ajuste negativo de O.F.", New ActionProcedure(AddressOf AccionAjusteNegativoOF), ExpertisApp.GetIcon("data_edit.ico"))
         End If
+#End If
     End Sub
 
     Protected Overridable Sub LoadGridActions()
@@ -86,10 +89,12 @@ Partial Public Class MntoOrdenFabricacion
             .Actions.Add("Abrir Origen", New ActionProcedure(AddressOf AccionAbrirOrigen), ExpertisApp.GetIcon("server_to_client.ico"))
         End With
 
+#If BODEGA Then
         If Me.mGestionBodega Then
             Me.GridOpPlanificadas.Actions.Add(cnABRIR_OP_PLANIF, New ActionProcedure(AddressOf AccionAbrirOpBodegaPlanif), ExpertisApp.GetIcon("data_edit.ico"))
             Me.GridOpReales.Actions.Add(cnABRIR_OP, New ActionProcedure(AddressOf AccionAbrirOpBodega), ExpertisApp.GetIcon("data_replace.ico"))
         End If
+#End If
     End Sub
 
     Protected Overridable Sub AccionGenerarOFComponente()
@@ -118,6 +123,7 @@ Partial Public Class MntoOrdenFabricacion
         ExpertisApp.OpenForm("MNTOCTRLPRO", New NumberFilterItem("IDOrden", CurrentRow("IDOrden")))
     End Sub
 
+#If BODEGA Then
     Protected Sub AccionGenerarOpBodega()
         If Me.mblnEsArticuloBodega Then
             Dim dctArticulos As New Generic.Dictionary(Of Integer, Double)
@@ -156,6 +162,7 @@ Partial Public Class MntoOrdenFabricacion
             Me.Requery.InvokeOnClick()
         End If
     End Sub
+#End If
 
     Protected Overridable Sub AccionAbrirMantenimientoArticulo()
         ExpertisApp.OpenForm("MARTICULO", New FilterItem("IDArticulo", FilterOperator.Equal, Me.grxMateriales.GetValue("IDComponente")))
@@ -319,9 +326,11 @@ Partial Public Class MntoOrdenFabricacion
         ' warehouse flag.
         mblnEsArticuloBodega = False
 
+#If BODEGA Then
         If Length(Me.CurrentRow("IDArticulo")) > 0 Then
             mblnEsArticuloBodega = ExpertisApp.ExecuteTask(Of String, Boolean)(AddressOf Business.Bodega.BdgVino.EsArticuloVino, CType(Me.CurrentRow("IDArticulo"), String))
         End If
+#End If
 
     End Sub
 #End Region

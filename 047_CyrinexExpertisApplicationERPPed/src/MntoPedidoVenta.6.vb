@@ -195,7 +195,7 @@ Partial Public Class MntoPedidoVenta
     End Sub
 
     Protected Overridable Sub CheckPendientes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPendientes.CheckedChanged
-        If RecordsState <> Engine.UI.RecordsState.Detached Then
+        If RecordsState <> Engine.UI.RecordsState.Initialize Then
             ' The line filter is reapplied only while a record is bound, because the grid
             ' DataSource is used as a DataTable.
             DirectCast(gridLineaPedido.DataSource, DataTable).DefaultView.RowFilter = FiltroLineasDePedido.Compose(New Engine.AdoFilterComposer)

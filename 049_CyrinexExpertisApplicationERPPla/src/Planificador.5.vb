@@ -201,7 +201,7 @@ Partial Public Class Planificador
     ''' <summary>
     ''' Routes by item type. Any other item type leaves e.Effect as the control set it.
     ''' </summary>
-    Private Sub CFControl1_MovingItem(ByVal objItem As Cyrinex.Expertis.Engine.Grid.Item, ByVal e As System.Windows.Forms.DragEventArgs) Handles CFControl1.MovingItem
+    Private Sub CFControl1_MovingItem(ByVal objItem As Item, ByVal e As System.Windows.Forms.DragEventArgs) Handles CFControl1.MovingItem
         If TypeOf objItem Is ItemTrabajoPlanif Then
             MovingItemTrabajo(objItem, e)
         ElseIf TypeOf objItem Is ItemTareaPlanif Then
@@ -375,7 +375,7 @@ Partial Public Class Planificador
     ''' <summary>
     ''' Routes by item type. Other item types get no follow-on periods.
     ''' </summary>
-    Private Sub CFControl1_ItemMoved(ByVal objItem As Cyrinex.Expertis.Engine.Grid.Item, ByVal InitialRow As Integer, ByVal e As System.EventArgs) Handles CFControl1.ItemMoved
+    Private Sub CFControl1_ItemMoved(ByVal objItem As Item, ByVal InitialRow As Integer, ByVal e As System.EventArgs) Handles CFControl1.ItemMoved
         If TypeOf objItem Is ItemTrabajoPlanif Then
             ItemMovedTrabajo(objItem, InitialRow, e)
         ElseIf TypeOf objItem Is ItemTareaPlanif Then

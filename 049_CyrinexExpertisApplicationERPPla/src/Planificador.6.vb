@@ -228,11 +228,11 @@ Partial Public Class Planificador
         Me.mnuHorario.Checked = Janus.Windows.UI.InheritableBoolean.False
         Me.mnuDiario.Checked = Janus.Windows.UI.InheritableBoolean.False
         Me.mnuMensual.Checked = Janus.Windows.UI.InheritableBoolean.False
-        If Me.CFControl1.ViewTypeDate = CFControl.TypeDate.Horas Then
+        If Me.CFControl1.ViewTypeDate = CFControl.TypeDate.Dia Then
             Me.mnuHorario.Checked = Janus.Windows.UI.InheritableBoolean.True
-        ElseIf Me.CFControl1.ViewTypeDate = CFControl.TypeDate.Dias Then
+        ElseIf Me.CFControl1.ViewTypeDate = CFControl.TypeDate.Mes Then
             Me.mnuDiario.Checked = Janus.Windows.UI.InheritableBoolean.True
-        ElseIf Me.CFControl1.ViewTypeDate = CFControl.TypeDate.Meses Then
+        ElseIf Me.CFControl1.ViewTypeDate = CFControl.TypeDate.Año Then
             Me.mnuMensual.Checked = Janus.Windows.UI.InheritableBoolean.True
         End If
     End Sub

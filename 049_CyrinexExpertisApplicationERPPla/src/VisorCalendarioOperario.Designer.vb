@@ -52,7 +52,7 @@ Partial Class VisorCalendarioOperario
         Me.AdvIDOficio = New Cyrinex.Expertis.Engine.UI.AdvSearch
         Me.lblOperario = New Cyrinex.Expertis.Engine.UI.Label
         Me.AdvIDOperario = New Cyrinex.Expertis.Engine.UI.AdvSearch
-        Me.CFControl1 = New Cyrinex.Expertis.Application.ERP.PlanificadorRecursos.CFControl
+        Me.CFControl1 = New Cyrinex.Expertis.Application.ERP.CFControl
         CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BottomRebar1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ToolBar, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -345,7 +345,7 @@ Partial Class VisorCalendarioOperario
     Friend WithEvents mnuFilter1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents mnuDeleteFilter1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents FraCriterios As Cyrinex.Expertis.Engine.UI.Frame
-    Friend WithEvents CFControl1 As Cyrinex.Expertis.Application.ERP.PlanificadorRecursos.CFControl
+    Friend WithEvents CFControl1 As Cyrinex.Expertis.Application.ERP.CFControl
     Friend WithEvents Separator1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents lblOperario As Cyrinex.Expertis.Engine.UI.Label
     Friend WithEvents AdvIDOperario As Cyrinex.Expertis.Engine.UI.AdvSearch

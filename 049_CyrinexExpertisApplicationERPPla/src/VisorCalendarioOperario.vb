@@ -29,7 +29,7 @@ Public Class VisorCalendarioOperario
 
 
     Private Sub LoadEmpresa()
-        Dim dt As DataTable = (New DataEngine).Filter("tbDatosEmpresa", "IDEmpresa")
+        Dim dt As DataTable = (New DataEngine).Filter("tbDatosEmpresa", "IDEmpresa", Nothing)
         ' This needs tbDatosEmpresa to return at least one row. The first row's IDEmpresa is kept
         ' in mIDEmpresa so that clearing the filter can restore it.
         mIDEmpresa = dt.Rows(0)("IDEmpresa") & String.Empty

@@ -108,7 +108,7 @@ Public Class CargaCapacidad
         End If
 
         dtProd = MyBE.Filter(Vista, Flt, Nothing, "IDCentro, " & colID, False, False)
-        dtPR = MyBrPR.Filter(Nothing, Nothing, Nothing)
+        dtPR = MyBrPR.Filter()
 
         ' Painting stays off until all rows, columns and items are loaded.
         CiControl1.CanPaint = False

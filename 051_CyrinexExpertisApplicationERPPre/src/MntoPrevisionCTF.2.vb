@@ -12,12 +12,6 @@ Partial Public Class MntoPrevisionCTF
 
 #Region "Propiedades"
 
-    Friend WithEvents lblcfwiCliente As Cyrinex.Expertis.Engine.UI.UnderLineLabel
-    Friend WithEvents lblcfwiFamilia As Cyrinex.Expertis.Engine.UI.UnderLineLabel
-    Friend WithEvents lblcfwiTipo As Cyrinex.Expertis.Engine.UI.UnderLineLabel
-    Friend WithEvents ULblDescArticulo As Cyrinex.Expertis.Engine.UI.UnderLineLabel
-    Friend WithEvents ULblDescZona As Cyrinex.Expertis.Engine.UI.UnderLineLabel
-    Friend WithEvents ULblDescSubFamilia As Cyrinex.Expertis.Engine.UI.UnderLineLabel
 #End Region
 
     ''' <summary>

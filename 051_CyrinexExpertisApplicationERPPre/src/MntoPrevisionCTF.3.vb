@@ -6,8 +6,6 @@ Imports Cyrinex.Expertis.Engine.UI
 Partial Public Class MntoPrevisionCTF
     Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
 
-    Friend WithEvents FwiFechaPrevision As Cyrinex.Expertis.Engine.UI.CalendarBox
-    Friend WithEvents ULblDescFormatoEnvase As Cyrinex.Expertis.Engine.UI.UnderLineLabel
 
 #Region "Grid"
     ''' <summary>

@@ -309,7 +309,6 @@ Partial Public Class MntoPrevisionCTF
 #End Region
 
 #Region "GrdDtColumnChange"
-    Private blnIsCancel As Boolean
     ''' <summary>
     ''' Maps an edit in the pivot grid back to the forecast lines of the current grid row. The
     ''' key columns of the current forecast type are used as a filter.
@@ -529,11 +528,9 @@ Partial Public Class MntoPrevisionCTF
 #End Region
 
 #Region " Datos Mantenimiento"
-    Private _Options As CTFOptions
 #End Region
 
 #Region " Datos Lineas Prevision "
-    Private OPrevLin As NeededData
 #End Region
 
 #Region " Acciones del Mnto "

@@ -10,9 +10,6 @@ Imports Cyrinex.Expertis.Business.BusinessEnum
 Partial Public Class MntoPrevisionCTF
     Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
 #Region " Windows Form Designer generated code "
-    Friend WithEvents FwiIDPrevision As Cyrinex.Expertis.Engine.UI.CounterTextBox
-    Friend WithEvents FwiDescPrevision As Cyrinex.Expertis.Engine.UI.TextBox
-    Friend WithEvents FilterExec As Janus.Windows.UI.CommandBars.UICommand
 
 #End Region
 

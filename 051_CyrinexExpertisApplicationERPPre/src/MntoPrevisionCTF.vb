@@ -8,21 +8,10 @@ Imports Cyrinex.Expertis.Business.BusinessEnum
 Partial Public Class MntoPrevisionCTF
     Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
 
-    Friend WithEvents Grid As Engine.UI.Grid
-    Friend WithEvents fwiCliente As Engine.UI.AdvSearch
-    Friend WithEvents fwiFamilia As Engine.UI.AdvSearch
-    Friend WithEvents fwiTipo As Engine.UI.AdvSearch
-    Friend WithEvents CmbTipoPrevision As Engine.UI.ComboBox
-    Friend WithEvents fwiIDArticulo As Engine.UI.AdvSearch
-    Friend WithEvents fwiIDZona As Engine.UI.AdvSearch
-    Friend WithEvents fwiIDSubFamilia As Engine.UI.AdvSearch
-    Friend WithEvents AdvFormatoEnvase As Engine.UI.AdvSearch
-    Friend WithEvents ChkPlanMaestro As Engine.UI.CheckBox
 
     ''' <summary>
     ''' Set this before ComposeFilter runs, since the filter is applied to its DefaultView.
     ''' </summary>
-    Dim DtGrid As DataTable
 
 
     ''' <summary>

@@ -256,7 +256,7 @@ Public Class EnvioASubContratacion
                     data(data.Length - 1) = p
                 Next
                 Dim d As New Business.Negocio.DataPrcCrearPedidoCompraSubcontratacion(data, frm.IDContador, frm.AgruparPorProveedor)
-                Dim l As Business.General.LogProcess = CType(New Engine.BE.DataEngine().RunProcess(GetType(Lornezo.Business.Negocio.PrcCrearPedidoCompraSubcontratacion), d), Business.General.LogProcess)
+                Dim l As Business.General.LogProcess = CType(New Engine.BE.DataEngine().RunProcess(GetType(Business.Negocio.PrcCrearPedidoCompraSubcontratacion), d), Business.General.LogProcess)
                 Me.Cursor = Cursors.Default
                 ' After the process runs, its log is shown, the checks are cleared and the grid is
                 ' reloaded, so the new sent and pending quantities appear.

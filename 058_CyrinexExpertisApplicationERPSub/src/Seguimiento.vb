@@ -13,7 +13,7 @@ Public Class Seguimiento
         TvSeg.Nodes.Clear()
         ' The tree is cleared before this exit, so an empty record leaves an empty tree rather
         ' than stale nodes.
-        If Me.CurrentData Is Nothing Then Exit Sub
+        If Me.CurrentData Is Nothing OrElse Me.CurrentData.Rows.Count = 0 Then Exit Sub
         If Not CurrentRow("IDOrden") Is Nothing Then
             Dim DE As New Engine.BE.DataEngine
             Dim Objetos As Collections.Hashtable

@@ -30,7 +30,7 @@ Public Class OPItem
   End Sub
 
   Public Sub New(ByVal StartDate As Date, ByVal EndDate As Date, ByVal rwOP As DataRow)
-    Me.New(StartDate, EndDate, rwOP(colNOrden) & "/" & rwOP(colSecuencia))
+    Me.New(StartDate, EndDate, CStr(rwOP(colNOrden) & "/" & rwOP(colSecuencia)))
     ' Must be set before the state check below, because Estado reads this row.
     mRw = rwOP
 
@@ -46,7 +46,7 @@ Public Class OPItem
     ' Finished orders are drawn hatched in black.
     If Me.Estado = enumofEstado.Finalizada Then
       Me.AlphaPercentage = 100
-      Me.ItemStyle = New ItemStyle(ItemStyleEnum.Hatch, Color.Black)
+      Me.ItemStyle = New ItemStyle(Color.Black, Drawing2D.HatchStyle.ForwardDiagonal)
     End If
   End Sub
 

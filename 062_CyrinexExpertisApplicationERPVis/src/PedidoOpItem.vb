@@ -22,7 +22,7 @@ Public Class PedidoOpItem
     ''' The text is NPedido/Secuencia. mRw is assigned only after the base constructor has run.
     ''' </summary>
     Public Sub New(ByVal StartDate As Date, ByVal EndDate As Date, ByVal rwOP As DataRow)
-        Me.New(StartDate, EndDate, rwOP(colNPedido) & "/" & rwOP(OPItem.colSecuencia))
+        Me.New(StartDate, EndDate, CStr(rwOP(colNPedido) & "/" & rwOP(OPItem.colSecuencia)))
         mRw = rwOP
     End Sub
 

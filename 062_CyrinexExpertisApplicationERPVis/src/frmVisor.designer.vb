@@ -53,7 +53,7 @@ Partial Class frmVisor
     Friend WithEvents mnuVerSecuencia1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents Separator2 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents CFControl1 As Cyrinex.Expertis.Application.ERP.CFDisplay.CFControl
+    Friend WithEvents CFControl1 As Cyrinex.Expertis.Application.ERP.CFControl
     Friend WithEvents Separator3 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents mnuHoy As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents Separator4 As Janus.Windows.UI.CommandBars.UICommand
@@ -147,7 +147,7 @@ Partial Class frmVisor
         Me.RightRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.TopRebar1 = New Janus.Windows.UI.CommandBars.UIRebar
         Me.Panel1 = New System.Windows.Forms.Panel
-        Me.CFControl1 = New Cyrinex.Expertis.Application.ERP.CFDisplay.CFControl
+        Me.CFControl1 = New Cyrinex.Expertis.Application.ERP.CFControl
         CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BottomRebar1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()

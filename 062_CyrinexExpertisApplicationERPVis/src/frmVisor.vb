@@ -446,11 +446,11 @@ Public Class frmVisor
         Me.mnuHorario.Checked = Janus.Windows.UI.InheritableBoolean.False
         Me.mnuDiario.Checked = Janus.Windows.UI.InheritableBoolean.False
         Me.mnuMensual.Checked = Janus.Windows.UI.InheritableBoolean.False
-        If CFControl1.ViewTypeDate = CFControl.TypeDate.Hourly Then
+        If CFControl1.ViewTypeDate = CFControl.TypeDate.Dia Then
             Me.mnuHorario.Checked = Janus.Windows.UI.InheritableBoolean.True
-        ElseIf CFControl1.ViewTypeDate = CFControl.TypeDate.Daily Then
+        ElseIf CFControl1.ViewTypeDate = CFControl.TypeDate.Mes Then
             Me.mnuDiario.Checked = Janus.Windows.UI.InheritableBoolean.True
-        ElseIf CFControl1.ViewTypeDate = CFControl.TypeDate.Monthly Then
+        ElseIf CFControl1.ViewTypeDate = CFControl.TypeDate.Año Then
             Me.mnuMensual.Checked = Janus.Windows.UI.InheritableBoolean.True
         End If
     End Sub
@@ -942,8 +942,8 @@ Public Class frmVisor
         dblCapacidad = 0
         dblCargaProc = 0
         If objCentro.GetItems.Length > 0 Then
-            dblCapacidad = objCentro.GetHours(dtStartDate, objCentro.GetItems(objCentro.GetItems.Length - 1).EndDate)
-            dblCargaProc = objCentro.GetOccupationHours(dtStartDate, objCentro.GetItems(objCentro.GetItems.Length - 1).EndDate)
+            dblCapacidad = objCentro.GetHours(dtStartDate, objCentro.GetItems()(objCentro.GetItems.Length - 1).EndDate)
+            dblCargaProc = objCentro.GetOccupationHours(dtStartDate, objCentro.GetItems()(objCentro.GetItems.Length - 1).EndDate)
             If dblCapacidad = 0 Then
                 dblCarga = 0
             Else

@@ -12,6 +12,9 @@
     Public Enum TipoImportacion
         NuevosDatos
         ActualizarDatosExistentes
+        ' The import screen's names (181) of the same kinds.
+        Insert = NuevosDatos
+        Update = ActualizarDatosExistentes
     End Enum
 
     Friend dtColumnas As DataTable

@@ -13,4 +13,14 @@ Public Enum enumTipoCampo
     TipoImage = 7
     TipoNVarchar = 8
     TipoNText = 9
+    ' The names the import's code uses for the same types.
+    TipoInteger = TipoInt
+    TipoNumeric = TipoDouble
+    TipoDate = TipoFecha
+    TipoNCadena = TipoNVarchar
+    ' ... and the import screen's names (181), after the column types of the grid.
+    [Boolean] = TipoBit
+    [DateTime] = TipoFecha
+    [Decimal] = TipoDouble
+    Int32 = TipoInt
 End Enum

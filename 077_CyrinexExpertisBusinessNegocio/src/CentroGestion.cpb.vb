@@ -11,6 +11,8 @@ Partial Public Class CentroGestion
         ' The promotions' invoicing (043): the sales invoices of the projects, counted as Facturas.
         Obra
         Contratos
+        ' The shipments' deposit consumptions (156): delivery notes, counted as Albaranes.
+        ExpedicionAlbaranes = Albaranes
     End Enum
 
     ''' <summary>

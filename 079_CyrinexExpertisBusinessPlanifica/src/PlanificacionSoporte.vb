@@ -44,23 +44,6 @@ Public Enum TipoInsertCompra
 End Enum
 
 ''' <summary>
-''' Which grid of the planning screens asks for its data: the needs one by one (GridAgrup,
-''' GridVisible) or grouped by item and date (the others).
-''' </summary>
-Public Enum EnumGridAgrup
-    GridAgrup
-    GridAgrupCrearOF
-    GridAgrupOF
-    GridVisible
-    GridAgrupada
-    GridAgrupadaInt
-    ' The purchase planning screen's (048) grids: the needs one by one, grouped by article and grouped by article and period.
-    SinAgrupar = GridAgrup
-    ArticuloFecha = 6
-    ArticuloSemana = 7
-End Enum
-
-''' <summary>
 ''' The purchase needs of a user's last purchase planning run.
 ''' </summary>
 Public Class NecesidadesCompra

@@ -177,6 +177,8 @@ Public Class Programador
             End If
         Next
 
+        ' With no operation planned or reported the range starts today.
+        If dtmIniRango = Date.MaxValue Then dtmIniRango = Date.Today
         dtmIniRango = New Date(dtmIniRango.Year, dtmIniRango.Month, dtmIniRango.Day)
 
         ' Moves back to the Monday of that week: a Wednesday goes back 2 days, a Sunday 6.

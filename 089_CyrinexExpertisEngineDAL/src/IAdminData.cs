@@ -16,6 +16,7 @@ namespace Cyrinex.Expertis.Engine.DAL
         // Other names the data providers use for the same modes (the reader mode gives a table).
         NonQuery = ExecuteNonQuery,
         DataTable = ExecuteReader,
+        Fill = ExecuteReader,
         XmlReader = ExecuteXmlReader,
         FillDataTable = ExecuteReader,
         DataSet = ExecuteReader,

@@ -64,7 +64,23 @@ namespace Cyrinex.Expertis.Engine
         // The purchase order screen (046): the current record read again, and the records of a filter.
         RefreshLast = Refresh, gotoWithFilter = All,
         // The collection and payment split dialog (103 frmDesglose): the view's structure, no rows.
-        SelectForView = SchemaOnly
+        SelectForView = SchemaOnly,
+        // The configurator screens (017): the record of a copy just made, under the filter given (Current,
+        // AddReset, Search), and the record shown read again (Select).
+        Current = All, AddReset = All, Search = All, Select = Refresh,
+        // The sales delivery note screen (002): the record looked up by the filter given (Seek), the data
+        // under a filter (RetrieveDataSet) and a new record (Add).
+        Seek = GoRecord, RetrieveDataSet = All, Add = NewRecord,
+        // The commercial quotes' treatment (200): the data under the query's filter (Filtrando).
+        Filtrando = All,
+        // The work order screens (045): the query again (ReloadData) and the current record read again (XMoveCurrent).
+        ReloadData = Refresh, XMoveCurrent = Refresh,
+        // The subcontracting screen (058): the data read again after sending (GetData).
+        GetData = All,
+        // The shipments' deposit consumptions (156): the query again after the notes are made.
+        RequeryFromPosition = Refresh,
+        // The projects screen (044): the first, last, next or previous record, a given one, and the data read again.
+        MoveFirst = GoFirst, MoveLast = GoLast, MoveNext = GoNext, MovePrevious = GoPrevious, MoveTo = GoRecord, RefreshData = Refresh
 			}
 			#endregion
 }

@@ -54,7 +54,11 @@ namespace Cyrinex.Expertis.Engine
         // ... and the till's (019) unmarking of the records it marked, by number (All).
         All = Numeric,
         // ... and the quality queries' name for a date (011).
-        Data = DateTime
+        Data = DateTime,
+        // ... and the sales delivery notes' pending expenses (002) NullText for a text code.
+        NullText = String,
+        // ... and the sales statistics' (142) state and yes/no filters given as numbers (NoString).
+        NoString = Numeric
     }
     #endregion
 }

@@ -6,6 +6,8 @@ namespace Cyrinex.Expertis.Engine
         /// NoRelation = 0 is the default value.
         /// </summary>
         NoRelation = 0,
+        // The commercial quotes' breakdown grid (200), requeried by hand.
+        NM = 0,
         ChildMode = 1,
         ComplementaryMode = 2,
         // Names the controls use for data read on its own, not linked to the primary record.
@@ -59,6 +61,13 @@ namespace Cyrinex.Expertis.Engine
         // The quality process screen's attribute grids (011), filled by code (Columns).
         Columns = NoRelation,
         // The profitability allocation dialog's share grids (053 frmRepartoRentabilidad), filled by code.
-        NotSet = NoRelation
+        NotSet = NoRelation,
+        // The work order dialogs' grids (045), read on their own or filled by code.
+        Single = NoRelation, OneToOne = NoRelation, Union = NoRelation,
+        // The configurator's structure conditions grid and evaluation grid (017), requeried or filled by code.
+        Default = NoRelation, OR = NoRelation,
+        // The forecast screen by months (051 MntoPrevisionCTF): its lines tied to the header (MasterDetail) and
+        // the month grid it fills by code from them (Indirect).
+        MasterDetail = ChildMode, Indirect = NoRelation
     }
 }

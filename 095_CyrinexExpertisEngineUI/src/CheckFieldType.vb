@@ -30,4 +30,9 @@ Public Enum CheckFieldType
     Numerica = Numeric
     ' ... and the fixed assets' capital gains query (037): the amounts typed in (Float).
     Float = Numeric
+    ' ... and the work order screens (045): the copies of a label to print (Unknown), the quantities
+    ' to take off a structure line (Cantidad); the subcontracting shipment's quantities (058, EditBox).
+    Unknown = Numeric
+    Cantidad = Numeric
+    EditBox = Numeric
 End Enum

@@ -135,6 +135,8 @@ Public Enum RecordsState
     ' ... and the customs invoices' screen (187): its grids edited (Modifying), and saved (DataSaved).
     Modifying = Modified
     DataSaved = Saved
+    ' ... and the data import (181): rows read from a spreadsheet and not saved yet (NewNotSaved).
+    NewNotSaved = [New]
     ' The sales order screen (047): an existing order shown (Selected), a new one (AddingRecord), and one
     ' being deleted (Deleting).
     Selected = Saved
@@ -149,4 +151,10 @@ Public Enum RecordsState
     Update = Modified
     CreatingNew = [New]
     DeletedNavigating = Deleted
+    ' The commercial quotes screen (200): a record shown (DataAvailable).
+    DataAvailable = Saved
+    ' The projects and budgets screens (044, 042): no record (NoExisteNingunRegistro), and a record locked
+    ' by another user (Locked: a state the screen bases here never enter, having no record locks).
+    NoExisteNingunRegistro = Initialize
+    Locked = PosibleLocked
 End Enum

@@ -13,4 +13,6 @@ Public Enum ReportExportFormatType
     ExcelRecord = 8
     ' The purchase order printing's and offers' name for PDF.
     PortableDocFormat = PDF
+    ' The offers' mailing dialog (200): no format chosen.
+    None = NoFormat
 End Enum

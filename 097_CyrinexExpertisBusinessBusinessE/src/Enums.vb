@@ -298,6 +298,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The certifications' names: none chosen (copy nothing), and both client and production.
         enCertNinguno = -1
         Ambos = ClienteProduccion
+        ' The projects screen's (044) copy of a certification for the client or for production.
+        ttcliente = Cliente
+        ttProduccion = Produccion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -317,6 +320,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tccCapitulo
         ' A project certified by chapters.
         PorCapitulos = tccCapitulo
+        CertificacionTrabajos = tccTrabajo ' the projects screen's (044) certification by works
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -703,6 +707,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AlbaranVentaAbono = AlbaranVenta
         ' ... and the components' work orders (045).
         OrdenDeFabricacion = OrdenFabricacion
+        ' ... and no document to open (the subcontracting's purchase orders, 058, listed only in the log).
+        Ninguno = -1
+        ' The commercial quotes' (200) names of the orders they launch.
+        PedidoDeVenta = PedidoVenta
+        PedidoDeCompra = PedidoCompra
+        ' The shipments' (156) name for the delivery notes they create.
+        Albaran = AlbaranVenta
 
     End Enum
 End Namespace
@@ -744,6 +755,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         teAlquiler
         teAlquilerCambioMaquina
         teAlquilerRetorno
+        ' The shipments' (156) runs: orders shipped, and deposit consumptions.
+        PedidoVenta = tePedido
+        Consumo = 5
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1975,6 +1989,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Presupuesto = ocProyectado
         ocBorrador = ocProyectado
         enumClosed = ocTerminado
+        ' The projects screen's (044) closed project.
+        ocEstadoCerrado = ocTerminado
+        ocEstadoCerrada = ocTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1988,6 +2005,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumocFilterOptions
         ocMyProjects
         ocAllProjects
+        ' The weekly work bonuses' (044) names: only my projects, all of them.
+        SoloMis = ocMyProjects
+        Todos = ocAllProjects
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2021,12 +2041,14 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumocenEstado
         ocenPendiente
         ocenTerminado
+        Pendiente = ocenPendiente ' the projects screen's (044) name
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumocenEstadoFactura
         ocenNoFacturado
         ocenFacturado
+        NoFacturada = ocenNoFacturado ' the projects screen's (044) name
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2070,6 +2092,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumfabCancelado = ofeOfAnulada
         Parada = Suspendida
         OFFabricada = Fabricada
+        ' The work-order viewer's names (062): an order ended, one in progress, one whose dates wait to be planned again.
+        enumofTerminado = ofeTerminada
+        EnEjecucion = ofeIniciada
+        Pendiente_Planificar = Pendiente
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2247,6 +2273,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omNoFacturado
         omFacturado
         omParcFacturado
+        sinFacturar = omNoFacturado ' the projects screen's (044) name
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2401,6 +2428,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Estimado = otPlanificado
         Vigente = otComenzado
         Estado_Ejecutado = otTerminado
+        ' The projects screen's (044) names: a planned work, a finished (closed) one.
+        Planificada = otPlanificado
+        Finalizada = otTerminado
+        otEstadoCerrado = otTerminado
+        ocEstadoCerrado = otTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2439,6 +2471,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tfContraTareasHoras = 5
         Facturable = 6
         enumotImpAutomatico = 7
+        ' The projects screen's (044) names: not billable, billed by its concepts, by milestones (due dates).
+        NoFacturable = SinFacturar
+        porConcepto = otfPorConceptos
+        FacturaPorconceptos = otfPorConceptos
+        HitosdeFacturacion = otfPorVencimientos
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2550,6 +2587,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumGasto = ottfGasto
         enummfVarios = ottfVarios
         enumInterno = ottfTrabajo
+        ' The projects screen's (044) names of the due dates' classes.
+        Materiales = ottfMaterial
+        ManoObra = ottfMod
+        Centros = ottfCentro
+        GastosViaje = ottfGasto
+        Varios = ottfVarios
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -22,6 +22,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumEstadoCertificacion
         enCertPendiente = 0
         enCertAceptada = 1
+        Abierta = enCertPendiente ' the projects screen's (044) open certification
     End Enum
 
     ''' <summary>

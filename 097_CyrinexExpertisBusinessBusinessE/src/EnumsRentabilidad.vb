@@ -23,6 +23,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Apunte = cnDiarios
         AlbaranUni = cnPartesTrabajo
         Nomina = cnGastos
+        FacturaVenta = cnFacturaVenta
     End Enum
 
     ''' <summary>

@@ -146,6 +146,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumtcdiTipoCoste
         tcdiDirecto
         tcdiIndirecto
+        enumCoste_Directo = tcdiDirecto ' the projects screen's (044) direct cost
     End Enum
 
     Public Enum enumtcfvTipoCoste
@@ -204,6 +205,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         lnpServido = pclservido
         pclActualizacionPrecio = pclpedido
         pclPerdida = pclCerrado
+        ' The subcontracting query's (058) name for a line being received (partly received).
+        EstadoEnCurso = pclparcservido
     End Enum
 
     Public Enum enumpvlEstado
@@ -346,6 +349,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         taMantenerPrecio = 2
         ' No choice made (the item type screen).
         Ninguno = 0
+        ' The quotes' article registration (200): valued again from the start.
+        Inicio = taRecalcular
     End Enum
 
     ''' <summary>
@@ -608,11 +613,14 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' machining operation, whose progress is what was sent (QEnviada).
         trOperacion = trInterna
         SubContratación = trExterna
+        ' The work-order viewer's name (062) for a subcontracted operation.
+        enumtrSubcontratada = trExterna
         Mecanizado = 2
-        ' The work order screens' names (045) for an operation done in house.
+        ' The work order screens' names (045): an operation done in house, and one made outside whose
+        ' subcontracting can be followed (its follow-up icon and SEGSUB, 058).
         trInterno = trInterna
-        Produccion = trInterna
-        OPEscandallo = trInterna
+        Produccion = trExterna
+        OPEscandallo = trExterna
     End Enum
 
     Public Enum enumtvcEstadoTransporte
@@ -639,6 +647,32 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The production planning's launch (050): the finished items' forecasts, by item.
         Prevision = tpPorArticulo
         Terminados = tpPorArticulo
+        ' The forecast screen's (051) names of these types.
+        Articulo = tpPorArticulo
+        Cliente = tpPorCliente
+        ArticuloCliente = tpArticuloCliente
+        ClienteArticulo = tpArticuloCliente
+        Zona = tpZona
+        ClienteTipoFamiliaSubFamilia = tpClienteTipoFamiliaSubFamilia
+        DDiaClienteEspecifico = tpClienteTipoFamiliaSubFamilia
+        DDiaTodosClientes = tpClienteTipoFamiliaSubFamiliaFormato
+        ' The other forecast screen's (051 MntoPrevisionCTF) names, in the order of its cases.
+        PrevDemandaClienteArtFam = tpPorArticulo
+        PrevDemandaArticuloZona = tpPorCliente
+        PrevDemandaTipoZona = tpArticuloCliente
+        PrevDemandaTipoFam = tpZona
+        PrevCliArtFormatoEnvase = tpClienteTipoFamiliaSubFamilia
+        PrevDemandaCliFormatoEnvase = tpClienteTipoFamiliaSubFamiliaFormato
+        Cliente_Articulo = tpArticuloCliente
+        Cliente_Tipo_Familia_SubFamilia = tpClienteTipoFamiliaSubFamilia
+        Formato_Envase = tpClienteTipoFamiliaSubFamiliaFormato
+        FamiliaCliente = tpClienteTipoFamiliaSubFamilia
+        FormatoEnvaseCliente = tpClienteTipoFamiliaSubFamiliaFormato
+        ClienteSemana = tpPorCliente
+        TotalSemanaArticulo = tpArticuloCliente
+        ZonaSemana = tpZona
+        TotalTipoArticuloCliente = tpClienteTipoFamiliaSubFamilia
+        Previsionfam_cli = tpClienteTipoFamiliaSubFamiliaFormato
     End Enum
 
     Public Enum enumpcEstadoPrograma

@@ -5,6 +5,7 @@ Public Interface IAction
     Sub Dispose()
     Property ActionList() As ActionList
     Property MDIFrame() As Object
+    Property Flags() As Integer
 End Interface
 
 Public Class ActionList

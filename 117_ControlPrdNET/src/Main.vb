@@ -8,7 +8,7 @@ Public Class Main
     Public Shared Sub Main()
 
         ' The main form runs only if the session opens. Otherwise the program ends.
-        If ExpertisApp.Open(True, SessionInfo.Runtime, True, True) Then
+        If ExpertisApp.Open(True, SessionInfo.All, True, True) Then
             Application.Run(New frmMain)
         End If
 

@@ -1,4 +1,4 @@
-Imports Cyrinex.Lornezo.Engine.UI
+Imports Cyrinex.Expertis.Engine.UI
 
 Partial Class frmActionBase
     Inherits System.Windows.Forms.Form
@@ -21,19 +21,19 @@ Partial Class frmActionBase
     'No lo modifique con el editor de código.
     Friend WithEvents btnCancel As Boton
     Friend WithEvents btnAnt As Boton
-    Public WithEvents pnlBody As Cyrinex.Lornezo.Engine.UI.Panel
-    Public WithEvents pnlCabecera As Cyrinex.Lornezo.Engine.UI.Panel
+    Public WithEvents pnlBody As Cyrinex.Expertis.Engine.UI.Panel
+    Public WithEvents pnlCabecera As Cyrinex.Expertis.Engine.UI.Panel
     Public WithEvents btnOk As Boton
-    Friend WithEvents lblTitle As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents lblTitle As Cyrinex.Expertis.Engine.UI.Label
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmActionBase))
-        Me.pnlCabecera = New Cyrinex.Lornezo.Engine.UI.Panel
+        Me.pnlCabecera = New Cyrinex.Expertis.Engine.UI.Panel
         Me.btnCancel = New Boton
         Me.btnOk = New Boton
         Me.btnAnt = New Boton
-        Me.lblTitle = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.pnlBody = New Cyrinex.Lornezo.Engine.UI.Panel
+        Me.lblTitle = New Cyrinex.Expertis.Engine.UI.Label
+        Me.pnlBody = New Cyrinex.Expertis.Engine.UI.Panel
         Me.pnlCabecera.suspendlayout()
         Me.SuspendLayout()
         '

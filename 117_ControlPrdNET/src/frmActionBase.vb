@@ -2,7 +2,7 @@
 
 Option Strict On
 
-Imports Cyrinex.Lornezo.Engine.UI
+Imports Cyrinex.Expertis.Engine.UI
 
 #End Region
 
@@ -35,14 +35,14 @@ Public Class frmActionBase
     ''' <summary>
     ''' This only drops the list reference; it does not dispose the form.
     ''' </summary>
-    Public Sub Dispose() Implements IAction.Dispose
+    Public Overloads Sub Dispose() Implements IAction.Dispose
         mActionList = Nothing
     End Sub
 
     Public Overridable Sub Execute() Implements IAction.Execute
         Me.Show()
         Me.WindowState = FormWindowState.Maximized
-        Me.Icon = Cyrinex.Lornezo.Engine.UI.Resources.iLornezo
+        Me.Icon = Cyrinex.Expertis.Engine.UI.Resources.ExpertisIcon
         ' Step numbering starts at 1, so Back is hidden only on the first step. ActionList must be
         ' set before Execute runs.
         Me.btnAnt.Visible = Me.mActionList.CurrentAction > 1

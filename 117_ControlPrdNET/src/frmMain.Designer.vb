@@ -17,38 +17,38 @@ Partial Class frmMain
     'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
     'Puede modificarse utilizando el Diseñador de Windows Forms. 
     'No lo modifique con el editor de código.
-    Friend WithEvents pnlTop As Cyrinex.Lornezo.Engine.UI.Panel
-    Friend WithEvents pnlOperario As Cyrinex.Lornezo.Engine.UI.Panel
-    Friend WithEvents pnlMaquina As Cyrinex.Lornezo.Engine.UI.Panel
-    Friend WithEvents pnlOF As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents pnlTop As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents pnlOperario As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents pnlMaquina As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents pnlOF As Cyrinex.Expertis.Engine.UI.Panel
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents btnOperario As Boton
     Friend WithEvents btnMaquina As Boton
     Friend WithEvents btnOrden As Boton
-    Friend WithEvents lblOperario As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents lblMaquina As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents lblOrden As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents pnlMenu As Cyrinex.Lornezo.Engine.UI.Panel
+    Friend WithEvents lblOperario As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblMaquina As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents lblOrden As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents pnlMenu As Cyrinex.Expertis.Engine.UI.Panel
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmMain))
-        Me.pnlTop = New Cyrinex.Lornezo.Engine.UI.Panel
-        Me.pnlOperario = New Cyrinex.Lornezo.Engine.UI.Panel
+        Me.pnlTop = New Cyrinex.Expertis.Engine.UI.Panel
+        Me.pnlOperario = New Cyrinex.Expertis.Engine.UI.Panel
         Me.btnOperario = New ControlPrdNET.Boton
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.lblOperario = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.pnlMaquina = New Cyrinex.Lornezo.Engine.UI.Panel
+        Me.lblOperario = New Cyrinex.Expertis.Engine.UI.Label
+        Me.pnlMaquina = New Cyrinex.Expertis.Engine.UI.Panel
         Me.btnMaquina = New ControlPrdNET.Boton
         Me.PictureBox2 = New System.Windows.Forms.PictureBox
-        Me.lblMaquina = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.pnlOF = New Cyrinex.Lornezo.Engine.UI.Panel
+        Me.lblMaquina = New Cyrinex.Expertis.Engine.UI.Label
+        Me.pnlOF = New Cyrinex.Expertis.Engine.UI.Panel
         Me.btnOrden = New ControlPrdNET.Boton
         Me.PictureBox3 = New System.Windows.Forms.PictureBox
-        Me.lblOrden = New Cyrinex.Lornezo.Engine.UI.Label
-        Me.pnlMenu = New Cyrinex.Lornezo.Engine.UI.Panel
+        Me.lblOrden = New Cyrinex.Expertis.Engine.UI.Label
+        Me.pnlMenu = New Cyrinex.Expertis.Engine.UI.Panel
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
         Me.MenuItem1 = New System.Windows.Forms.MenuItem
         Me.pnlTop.suspendlayout()

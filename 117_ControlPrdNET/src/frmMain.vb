@@ -1,13 +1,13 @@
 Option Compare Text
 
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.Produccion
-Imports Cyrinex.Lornezo.Engine.DA
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Session
-Imports Cyrinex.Lornezo.Engine.Enumerados
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.Produccion
+Imports Cyrinex.Expertis.Engine.DA
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Session
+Imports Cyrinex.Expertis.Engine.Enumerados
 
 Public Class frmMain
 
@@ -84,7 +84,7 @@ Public Class frmMain
 
         ' Skips icon, menu and data loading when hosted in the designer.
         If Not Me.DesignMode Then
-            Me.Icon = Cyrinex.Lornezo.Engine.UI.Resources.LornezoIcon
+            Me.Icon = Cyrinex.Expertis.Engine.UI.Resources.ExpertisIcon
             LoadMenu()
             Dim obj As New OFControl
             ' Every workflow reads and writes row 0 of this table, so AddNewForm must return a
@@ -228,7 +228,7 @@ Public Class frmMain
     Private Sub CerrarAutentificacion()
         ' se ha eliminado el manejo de las propiedades del formpadrencet
         ' y se ha sustituido por el metodo estático CloseSession de lornezo app
-        LornezoApp.CloseSession()
+        ExpertisApp.CloseSession()
 
     End Sub
 
@@ -301,7 +301,7 @@ Public Class frmMain
     ''' Builds a vertical column of buttons for udtMenu under objPanel, inside pnlMenu. Tapping the
     ''' same panel again rebuilds the menu instead of toggling it off.
     ''' </summary>
-    Private Sub ShowMenu(ByVal objPanel As Cyrinex.Lornezo.Engine.UI.Panel, ByRef udtMenu As udtMenu)
+    Private Sub ShowMenu(ByVal objPanel As Cyrinex.Expertis.Engine.UI.Panel, ByRef udtMenu As udtMenu)
         Dim intLeft As Integer
         Dim intHeight As Integer
         Dim intWidth As Integer

@@ -1,10 +1,10 @@
 Option Compare Text
 
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Business.Produccion
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.BE
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Business.Produccion
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.BE
 
 ''' <summary>
 ''' Takes the good quantity made and an optional incident, and writes both into row 0 of the parent
@@ -132,7 +132,7 @@ Public Class frmSelCantidad
         lngTop = 4
         lngH = CType(((Me.pnlBody.Height - lngTop - 8) / (cintRows + 1)), Integer)
 
-        dtIncd = New Incidencia().Filter(Nothing, Nothing, Nothing)
+        dtIncd = New Incidencia().Filter()
 
         lngItem = 0
         ' An empty incident table leaves an empty array and no buttons.

@@ -25,7 +25,7 @@ Partial Class frmSelCentro
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents gridCentro As Cyrinex.Lornezo.Engine.UI.Grid
+    Friend WithEvents gridCentro As Cyrinex.Expertis.Engine.UI.Grid
     Public WithEvents txtIdCentro As Janus.Windows.GridEX.EditControls.EditBox
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -36,7 +36,7 @@ Partial Class frmSelCentro
         Dim GridEXLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmSelCentro))
         Me.txtIdCentro = New Janus.Windows.GridEX.EditControls.EditBox
-        Me.gridCentro = New Cyrinex.Lornezo.Engine.UI.Grid
+        Me.gridCentro = New Cyrinex.Expertis.Engine.UI.Grid
         Me.pnlCabecera.suspendlayout()
         Me.pnlBody.suspendlayout()
         CType(Me.gridCentro, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -80,7 +80,7 @@ Partial Class frmSelCentro
         'gridCentro
         '
         Me.gridCentro.AllowCardSizing = False
-        Me.gridCentro.AllowColumnDrag = False
+        Me.gridCentro.AllowColumnDrag = Janus.Windows.GridEX.InheritableBoolean.False
         Me.gridCentro.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
         Me.gridCentro.ColumnAutoResize = True
         Me.gridCentro.ColumnSetHeaders = Janus.Windows.GridEX.InheritableBoolean.True

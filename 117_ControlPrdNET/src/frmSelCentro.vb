@@ -1,9 +1,9 @@
 Option Compare Text
 
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.BE
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.BE
 Imports System.ComponentModel
 
 ''' <summary>

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmSelOperario
-    Inherits Cyrinex.Expertis.Engine.UI.frmActionBase
+    Inherits ControlPrdNET.frmActionBase
 
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -1,6 +1,6 @@
 Option Compare Text
 Public Class frmSelOperario
-    Inherits Cyrinex.Expertis.Engine.UI.frmActionBase
+    Inherits ControlPrdNET.frmActionBase
 
 #Region "Windows Form Designer generated code "
 

@@ -1,10 +1,10 @@
 Option Compare Text
 Partial Public Class frmSelOrden
-    Inherits Cyrinex.Lornezo.Engine.UI.frmActionBase
+    Inherits ControlPrdNET.frmActionBase
 
 #Region "Windows Form Designer generated code "
     Friend WithEvents txtNOrden As Janus.Windows.GridEX.EditControls.EditBox
-    Friend WithEvents gridOrden As Cyrinex.Lornezo.Engine.UI.Grid
+    Friend WithEvents gridOrden As Cyrinex.Expertis.Engine.UI.Grid
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -26,7 +26,7 @@ Partial Public Class frmSelOrden
         Dim gridOrden_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSelOrden))
         Me.txtNOrden = New Janus.Windows.GridEX.EditControls.EditBox
-        Me.gridOrden = New Cyrinex.Lornezo.Engine.UI.Grid
+        Me.gridOrden = New Cyrinex.Expertis.Engine.UI.Grid
         Me.pnlBody.suspendlayout()
         Me.pnlCabecera.suspendlayout()
         CType(Me.gridOrden, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -1,13 +1,13 @@
 Option Compare Text
-Imports Cyrinex.Lornezo.Engine.BE.BusinessHelper
-Imports Cyrinex.Lornezo.Engine.UI.LornezoApp
-Imports Cyrinex.Lornezo.Business.Produccion
-Imports Cyrinex.Lornezo.Business.Negocio
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Business.General
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.UI.WinControls
-Imports Cyrinex.Lornezo.Engine.UI
+Imports Cyrinex.Expertis.Engine.BE.BusinessHelper
+Imports Cyrinex.Expertis.Engine.UI.ExpertisApp
+Imports Cyrinex.Expertis.Business.Produccion
+Imports Cyrinex.Expertis.Business.Negocio
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Business.General
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.UI.WinControls
+Imports Cyrinex.Expertis.Engine.UI
 Imports Janus.Windows.GridEX
 Imports System.ComponentModel
 Partial Public Class frmSelOrden
@@ -30,7 +30,7 @@ Partial Public Class frmSelOrden
 
     'No olvidar situarlo en el activated
     Private Sub frmSelOrden_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        Dim objGeneral As New Cyrinex.Lornezo.Business.General.General
+        Dim objGeneral As New General
         Dim strOrden As String = String.Empty
 
         Icon = My.Resources.iOrden
@@ -196,7 +196,7 @@ Partial Public Class frmSelOrden
                         udtOrden.strIdOperacion = CStr(dvOrden(posOrden)("IdOperacion"))
                         Return udtOrden
                     Else
-                        LornezoApp.GenerateMessage("Debe seleccionar solo una orden de trabajo", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        ExpertisApp.GenerateMessage("Debe seleccionar solo una orden de trabajo", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End If
                 End If
             End If

@@ -22,7 +22,7 @@ Partial Class frmSelOrdenIniciada
         Dim gridOrden_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSelOrdenIniciada))
         Me.txtNOrden = New Janus.Windows.GridEX.EditControls.EditBox()
-        Me.gridOrden = New Cyrinex.Lornezo.Engine.UI.Grid()
+        Me.gridOrden = New Cyrinex.Expertis.Engine.UI.Grid()
         Me.pnlBody.SuspendLayout()
         Me.pnlCabecera.SuspendLayout()
         CType(Me.gridOrden, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -91,5 +91,5 @@ Partial Class frmSelOrdenIniciada
 
     End Sub
     Friend WithEvents txtNOrden As Janus.Windows.GridEX.EditControls.EditBox
-    Friend WithEvents gridOrden As Cyrinex.Lornezo.Engine.UI.Grid
+    Friend WithEvents gridOrden As Cyrinex.Expertis.Engine.UI.Grid
 End Class

@@ -69,7 +69,7 @@ Public Class frmSelOrdenIniciada
         udtOrden = GetDescOrden()
 
         ' Añadimos los datos a la tabla de control
-        Dim ofControl As New Cyrinex.Lornezo.Business.Produccion.OFControl
+        Dim ofControl As New Cyrinex.Expertis.Business.Produccion.OFControl
         DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("IDOrden") = udtOrden.intIDOrden
         DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("NOrden") = udtOrden.strNOrden
         DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("IDArticulo") = udtOrden.strIDArticulo
@@ -77,7 +77,7 @@ Public Class frmSelOrdenIniciada
         ' The order fields go into row 0 first so the BusinessData wrapper starts from them. Each
         ' value below is set before its rule runs, so the rule sees it and may fill in other
         ' fields.
-        Dim bd As New Cyrinex.Lornezo.Engine.BusinessData(DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0))
+        Dim bd As New Cyrinex.Expertis.Engine.BusinessData(DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0))
 
         ofControl.ApplyBusinessRule("NOrden", DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("NOrden"), bd, Nothing)
 
@@ -158,15 +158,15 @@ Public Class frmSelOrdenIniciada
 
             'Buscar Desc Orden
 
-            Dim flt As New Cyrinex.Lornezo.Engine.Filter
+            Dim flt As New Cyrinex.Expertis.Engine.Filter
             ' The text must convert to an integer; CInt throws otherwise.
-            flt.Add(New Cyrinex.Lornezo.Engine.FilterItem("NOrden", CInt(Me.txtNOrden.Text)))
+            flt.Add(New Cyrinex.Expertis.Engine.FilterItem("NOrden", CInt(Me.txtNOrden.Text)))
 
             ' Cargarmos el DV
             Dim dv As DataView = CType(Me.gridOrden.DataSource, System.Data.DataView)
             ' This replaces the centre and operator filter from CargarGrid on the same view, so a
             ' typed number is searched among all loaded orders.
-            dv.RowFilter = flt.Compose(New Cyrinex.Lornezo.Engine.AdoFilterComposer())
+            dv.RowFilter = flt.Compose(New Cyrinex.Expertis.Engine.AdoFilterComposer())
             Me.gridOrden.DataSource = dv
 
             'Nos fijamos en el contenido del grid para saber si estamos ante una orden iniciada
@@ -244,24 +244,24 @@ Public Class frmSelOrdenIniciada
         Dim dr As DataRow()
 
         ' Automáticamente cargamos Centro y Operario
-        Dim strIDCentro As String = Cyrinex.Lornezo.Engine.Global.Nz(DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("IDCentro"), String.Empty)
-        Dim strIDOperario As String = Cyrinex.Lornezo.Engine.Global.Nz(DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("IDOperario"), String.Empty)
+        Dim strIDCentro As String = Cyrinex.Expertis.Engine.Global.Nz(DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("IDCentro"), String.Empty)
+        Dim strIDOperario As String = Cyrinex.Expertis.Engine.Global.Nz(DirectCast(Me.ParentForm, frmMain).dtOFControl.Rows(0)("IDOperario"), String.Empty)
 
-        Dim flt As New Cyrinex.Lornezo.Engine.Filter
+        Dim flt As New Cyrinex.Expertis.Engine.Filter
 
         ' Si ya había seleccionado algun operario, se lo cargamos
-        If Microsoft.VisualBasic.Len(strIDCentro) > 0 Then flt.Add(New Cyrinex.Lornezo.Engine.FilterItem("IDCentro", strIDCentro))
+        If Microsoft.VisualBasic.Len(strIDCentro) > 0 Then flt.Add(New Cyrinex.Expertis.Engine.FilterItem("IDCentro", strIDCentro))
         ' Centre and operator each filter only when already set in the control row; with neither
         ' set, every loaded order is listed.
-        If Microsoft.VisualBasic.Len(strIDOperario) > 0 Then flt.Add(New Cyrinex.Lornezo.Engine.FilterItem("IDOperario", strIDOperario))
+        If Microsoft.VisualBasic.Len(strIDOperario) > 0 Then flt.Add(New Cyrinex.Expertis.Engine.FilterItem("IDOperario", strIDOperario))
 
 
         Dim ProdXMLLecture As New General()
         ds.ReadXml(ProdXMLLecture.FilePath())
-        dr = ds.Tables(0).Select(flt.Compose(New Cyrinex.Lornezo.Engine.AdoFilterComposer()))
+        dr = ds.Tables(0).Select(flt.Compose(New Cyrinex.Expertis.Engine.AdoFilterComposer()))
 
         dtAux = New DataView(ds.Tables(0))
-        dtAux.RowFilter = flt.Compose(New Cyrinex.Lornezo.Engine.AdoFilterComposer())
+        dtAux.RowFilter = flt.Compose(New Cyrinex.Expertis.Engine.AdoFilterComposer())
 
         Me.gridOrden.DataSource = dtAux
 

@@ -45,7 +45,7 @@ Public Class frmSelRechazo
 
 		Me.txtQRechazada.Text = 0
 
-		Me.Icon = Cyrinex.Expertis.Engine.UI.Resources.iRechazo
+		Me.Icon = Resources.iRechazo
 		Me.lblTitle.Text = "Introducción de Cantidades Rechazadas"
 
 		' Picks up rejects already entered for this run. This may be Nothing.

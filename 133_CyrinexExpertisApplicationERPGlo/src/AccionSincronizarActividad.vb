@@ -24,7 +24,7 @@ Public Class AccionSincronizarActividad
 
                 ' Only the first row's activity is synchronised. Contact persons are passed as
                 ' NoSincronizarObjetosRegistrados, so they are not synchronised.
-                dtSincronizacion = New dataSincronizacion(CInt(Record.Rows(0)("IDActividad")), dataSincronizacion.enumTipoSincroPersonasContacto.NoSincronizarObjetosRegistrados)
+                dtSincronizacion = New dataSincronizacion(CInt(Record.Rows(0)("IDActividad")), dataSincronizacion.enumTipoSincroPersonasContacto.Ninguna)
                 Call IntegracionOutlook.Sincronizar(dtSincronizacion)
 
                 ExpertisApp.GenerateMessage("Sincronización finalizada.", MessageBoxButtons.OK, MessageBoxIcon.Information)

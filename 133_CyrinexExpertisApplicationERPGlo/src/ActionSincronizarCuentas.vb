@@ -22,7 +22,7 @@ Public Class ActionSincronizarCuentas
 
             ' If the dialog returns OK with no activities and no contacts chosen, nothing is
             ' synchronised and no message is shown.
-            If frm.TipoSincronizacionActividades <> frmConfigSincronizacionCuenta.enumTipoSincroActividades.Ninguna OrElse frm.TipoSincronizacionPersonasContacto <> dataSincronizacion.enumTipoSincroPersonasContacto.NoSincronizarObjetosRegistrados Then
+            If frm.TipoSincronizacionActividades <> frmConfigSincronizacionCuenta.enumTipoSincroActividades.Ninguna OrElse frm.TipoSincronizacionPersonasContacto <> dataSincronizacion.enumTipoSincroPersonasContacto.Ninguna Then
                 If frm.TipoSincronizacionActividades <> frmConfigSincronizacionCuenta.enumTipoSincroActividades.Ninguna Then
                     ' The activity choice picks the constructor. Account uses the first row's
                     ' IDEmpresa as a string, operator passes True, and anything else uses the
@@ -38,7 +38,7 @@ Public Class ActionSincronizarCuentas
                     ' Contacts only, with the operator flag False. IDEmpresa is set only for
                     ' account contacts, so other contact modes run without an account.
                     dtSincronizacion = New dataSincronizacion(frm.TipoSincronizacionPersonasContacto, False)
-                    If frm.TipoSincronizacionPersonasContacto = dataSincronizacion.enumTipoSincroPersonasContacto.SincronizarContactosCuenta Then
+                    If frm.TipoSincronizacionPersonasContacto = dataSincronizacion.enumTipoSincroPersonasContacto.Cuenta Then
                         dtSincronizacion.IDEmpresa = Record.Rows(0)("IDEmpresa")
                     End If
                 End If
@@ -83,7 +83,7 @@ Public Class ActionSincronizarCuentas
             If Not dtCuentas Is Nothing AndAlso dtCuentas.Rows.Count > 0 Then
                 ' dtCuentas only decides whether to sync. The sync itself receives no account
                 ' list, just the operator flag True.
-                dtSincronizacion = New dataSincronizacion(dataSincronizacion.enumTipoSincroPersonasContacto.NoSincronizarObjetosRegistrados, True)
+                dtSincronizacion = New dataSincronizacion(dataSincronizacion.enumTipoSincroPersonasContacto.Ninguna, True)
                 Call IntegracionOutlook.Sincronizar(dtSincronizacion)
 
                 ExpertisApp.GenerateMessage("Sincronización finalizada.", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -95,10 +95,10 @@ Partial Public Class MntoExpediciones
             End If
             If ExpertisApp.GenerateMessage("Se va a proceder a la Generación de Albaranes de las líneas seleccionadas. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Me.Cursor = Cursors.WaitCursor
-                Dim objParam As New Lornezo.Business.Negocio.DataPrcAlbaranar(arrAlbarnar, Me.AdvIDContador.Text, CDate(cbxFechaAlbaran.Value), objInfo.IDTipoAlbaran, enumTipoExpedicion.PedidoVenta)
+                Dim objParam As New Business.Negocio.DataPrcAlbaranar(arrAlbarnar, Me.AdvIDContador.Text, CDate(cbxFechaAlbaran.Value), objInfo.IDTipoAlbaran, enumTipoExpedicion.PedidoVenta)
                 Dim objBE As New Expertis.Engine.BE.DataEngine
                 Dim objLogProcess As AlbaranLogProcess
-                objLogProcess = objBE.RunProcess(GetType(Lornezo.Business.Negocio.PrcAlbaranarPedidosVenta), objParam)
+                objLogProcess = objBE.RunProcess(GetType(Business.Negocio.PrcAlbaranarPedidosVenta), objParam)
                 Me.Cursor = Cursors.Default
                 ' With no log, nothing is refreshed, and the lot, serial and compatible-item
                 ' selections are kept.
@@ -186,10 +186,10 @@ Partial Public Class MntoExpediciones
         End If
         If objForm.ShowDialog = DialogResult.OK Then
             Dim idAlbaran As Integer = CInt(objForm.ReturnAdvValorSelec)
-            Dim objParam As New Lornezo.Business.Negocio.DataPedidoAlbaranar(idAlbaran, arrAlbarnar)
+            Dim objParam As New Business.Negocio.DataPedidoAlbaranar(idAlbaran, arrAlbarnar)
             Dim objBE As New Expertis.Engine.BE.DataEngine
             Dim objLogProcess As AlbaranLogProcess
-            objLogProcess = objBE.RunProcess(GetType(Lornezo.Business.Negocio.PrcAlbaranPedidoEnAlbaranExistente), objParam)
+            objLogProcess = objBE.RunProcess(GetType(Business.Negocio.PrcAlbaranPedidoEnAlbaranExistente), objParam)
             If Not objLogProcess Is Nothing Then
                 mLotes.LoteCollection.Clear()
                 mSeries.SerieCollection.Clear()

@@ -49,11 +49,11 @@ Partial Public Class IntegracionOutlook
             .UserProperties.Add("IDAppointment", Microsoft.Office.Interop.Outlook.OlUserPropertyType.olNumber).Value = data.IDAppointment
             ' Any other Prioridad value leaves Importance at Outlook's default.
             Select Case data.Prioridad
-                Case enumotaPrioridad.Alta
+                Case enumotaPrioridad.otaAlta
                     .Importance = Microsoft.Office.Interop.Outlook.OlImportance.olImportanceHigh
-                Case enumotaPrioridad.Baja
+                Case enumotaPrioridad.otaBaja
                     .Importance = Microsoft.Office.Interop.Outlook.OlImportance.olImportanceLow
-                Case enumotaPrioridad.Normal
+                Case enumotaPrioridad.otaMedia
                     .Importance = Microsoft.Office.Interop.Outlook.OlImportance.olImportanceNormal
             End Select
             .Save()
@@ -192,7 +192,7 @@ Partial Public Class IntegracionOutlook
                     Dim DatosUpdate As New UpdateData
                     DatosUpdate.Data = dtDatos
                     DatosUpdate.EntityName = "EmpresaActividad"
-                    DeEngine.Update(DatosUpdate)
+                    DeEngine.Update(DatosUpdate, Nothing)
                 ElseIf Fecha1 < Nz(oRow("FechaModificacionAudi"), Date.MinValue) Then
                     ' Actualizamos el outlook
                     Dim bData As New dataUpdateAppointment(data.App, CDate(Nz(oRow("Fecha"), Date.MinValue)), CDate(Nz(oRow("Hora"), Date.MinValue)), Nz(oRow("Duracion"), 0), (oRow("Texto") & String.Empty))
@@ -230,7 +230,7 @@ Partial Public Class IntegracionOutlook
 
         ' When the calendar held no linked appointments, no ID-list condition is added.
         If Length(IDsTratados) > 0 Then
-            Filtro.Add(New InListFilterItem("IDActividad", Split(IDsTratados, ",", -1, CompareMethod.Text)))
+            Filtro.Add(New InListFilterItem("IDActividad", Split(IDsTratados, ",", -1, CompareMethod.Text), FilterType.Numeric, False))
         End If
 
         dtDatos = New DataEngine().Filter("vIntegracionOutlookActividades", Filtro)
@@ -240,7 +240,7 @@ Partial Public Class IntegracionOutlook
             For Each dRow As DataRow In dtDatos.Rows
                 StrDescrip = dRow("DescTipoActividad") & " - " & dRow("DescEmpresa")
                 ' A null Fecha or Hora becomes Date.MinValue, and a null Duracion becomes 0.
-                Dim oApp As New dataAppointment(CInt(dRow("IDActividad")), StrDescrip, CDate(Nz(dRow("Fecha"), Date.MinValue)), CDate(Nz(dRow("Hora"), Date.MinValue)), Nz(dRow("Duracion"), 0), (dRow("Texto") & String.Empty))
+                Dim oApp As New dataAppointment(CInt(dRow("IDActividad")), StrDescrip, CDate(Nz(dRow("Fecha"), Date.MinValue)), CDate(Nz(dRow("Hora"), Date.MinValue)), CDbl(Nz(dRow("Duracion"), 0)), CStr(dRow("Texto") & String.Empty))
                 NewAppointment(oApp)
             Next
 
@@ -270,7 +270,10 @@ Partial Public Class IntegracionOutlook
                     dtDatos.Rows(0).Item("FechaInicioPrev") = data.App.Start
                     dtDatos.Rows(0).Item("FechaFinPrev") = data.App.End
                     dtDatos.Rows(0).Item("Texto") = data.App.Body
-                    BusinessHelper.UpdateTable(dtDatos)
+                    Dim DatosUpdate As New UpdateData
+                    DatosUpdate.Data = dtDatos
+                    DatosUpdate.EntityName = "ObraTarea"
+                    Call New DataEngine().Update(DatosUpdate, Nothing)
                 ElseIf Fecha1 < Nz(oRow("FechaModificacionAudi"), Date.MinValue) Then
                     Dim bData As New dataUpdateAppointment(data.App, CDate(Nz(oRow("FechaInicioPrev"), Date.MinValue)), CDate(Nz(oRow("FechaFinPrev"), Date.MinValue)), (oRow("Texto") & String.Empty))
                     UpdateAppointment(bData)
@@ -307,7 +310,7 @@ Partial Public Class IntegracionOutlook
         Next
 
         If Length(IDsTratados) > 0 Then
-            Filtro.Add(New InListFilterItem("IDTarea", Split(IDsTratados, ",", -1, CompareMethod.Text)))
+            Filtro.Add(New InListFilterItem("IDTarea", Split(IDsTratados, ",", -1, CompareMethod.Text), FilterType.Numeric, False))
         End If
 
         dtDatos = New DataEngine().Filter("vIntegracionOutlookTareas", Filtro)
@@ -318,7 +321,7 @@ Partial Public Class IntegracionOutlook
                 StrDescrip = dRow("DescTipoTarea") & " - " & dRow("DescObra")
                 ' Task rows give a start and an end instead of a duration, and they also pass
                 ' Prioridad.
-                Dim oApp As New dataAppointment(CInt(dRow("IDTarea")), StrDescrip, CDate(Nz(dRow("FechaInicioPrev"), Date.MinValue)), CDate(Nz(dRow("FechaFinPrev"), Date.MinValue)), (dRow("Texto") & String.Empty), dRow("Prioridad"))
+                Dim oApp As New dataAppointment(CInt(dRow("IDTarea")), StrDescrip, CDate(Nz(dRow("FechaInicioPrev"), Date.MinValue)), CDate(Nz(dRow("FechaFinPrev"), Date.MinValue)), CStr(dRow("Texto") & String.Empty), CType(dRow("Prioridad"), enumotaPrioridad))
                 NewAppointment(oApp)
             Next
 

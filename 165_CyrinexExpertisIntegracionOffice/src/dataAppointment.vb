@@ -10,7 +10,7 @@ Public Class dataAppointment
     Public Hora As DateTime
     Public Duracion As Double
     Public Origen As dataSincronizacion.enumOrigen
-    Public Prioridad As Lornezo.Business.BusinessEnum.enumotaPrioridad
+    Public Prioridad As Global.Cyrinex.Expertis.Business.BusinessEnum.enumotaPrioridad
 
     ''' <summary>
     ''' Only Origen is set. Dates stay DateTime.MinValue, Duracion stays 0 and the text fields
@@ -24,7 +24,7 @@ Public Class dataAppointment
     ''' Origen is always TareasObra here, and Hora and Duracion keep their defaults. The task ID
     ''' is stored as text, so 42 becomes "42".
     ''' </summary>
-    Public Sub New(ByVal IDTarea As Integer, ByVal Asunto As String, ByVal FechaInicio As Date, ByVal FechaFin As Date, ByVal Body As String, Optional ByVal Importancia As Lornezo.Business.BusinessEnum.enumotaPrioridad = Business.BusinessEnum.enumotaPrioridad.PrioridadBaja)
+    Public Sub New(ByVal IDTarea As Integer, ByVal Asunto As String, ByVal FechaInicio As Date, ByVal FechaFin As Date, ByVal Body As String, Optional ByVal Importancia As Global.Cyrinex.Expertis.Business.BusinessEnum.enumotaPrioridad = Global.Cyrinex.Expertis.Business.BusinessEnum.enumotaPrioridad.otaBaja)
         MyBase.New()
         IDAppointment = CStr(IDTarea)
         Me.Asunto = Asunto

@@ -286,7 +286,7 @@ Public Class CIRecuperarDatos
         Try
             ' The sheet must be named like the target table. A value of Articulo reads
             ' [Articulo$]. Any "]" is removed so the name cannot close the bracketed identifier.
-            Dim cmd As New System.Data.OleDb.OleDbCommand("SELECT * FROM [" & Replace(CStr(cbxTabla.Value), "]", String.Empty) & "$]", MyConnection)
+            Dim cmd As New System.Data.OleDb.OleDbCommand("SELECT * FROM [" & Strings.Replace(CStr(cbxTabla.Value), "]", String.Empty) & "$]", MyConnection)
             dta = New System.Data.OleDb.OleDbDataAdapter
             dta.SelectCommand = cmd
             dta.Fill(dts)

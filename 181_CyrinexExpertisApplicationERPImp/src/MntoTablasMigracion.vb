@@ -42,7 +42,7 @@ Public Class MntoTablasMigracion
     Private Sub cbxTabla_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbxTabla.Validating
         ' Only a new record loads its entity and field list from the table definition. Stored
         ' records keep the fields already bound to the grid.
-        If (CurrentRow.RowState = DataRowState.Added) Then
+        If CurrentRow IsNot Nothing AndAlso CurrentRow.RowState = DataRowState.Added Then
             If Length(Me.cbxTabla.Value) > 0 Then
                 Me.txtEntidad.Text = ExpertisApp.ExecuteTask(Of String, String)(AddressOf MigracionDatos.FindEntity, CType(Me.cbxTabla.Value, String))
                 Dim dataGet As New CamposTablasImportacionDatos.DataGetCampos(CType(Me.cbxTabla.Value, String), Nothing)

@@ -17,6 +17,10 @@ Public Class frmRemplazar
         ReplaceAllErrors
         ReplaceAllEqualErrors
         Cancelar
+        ' The import screen's names (CIRecuperarDatos) of the same choices.
+        SelectedRecord = ReplaceSelectedRecord
+        AllErrors = ReplaceAllErrors
+        AllEqualErrors = ReplaceAllEqualErrors
     End Enum
 #End Region
 

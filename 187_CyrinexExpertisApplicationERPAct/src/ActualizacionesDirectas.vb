@@ -25,7 +25,7 @@ Public Class DocumentoIdentificativoCliente
             ' Duplicate selected rows are collapsed, so each customer is checked once.
             ' Selected IDs 5, 5 and 7 give the list {5, 7}.
             Dim lstIDs As List(Of Object) = (From rw As DataRow In record.AsEnumerable Select rw("IDCliente")).Distinct.ToList()
-            Dim dtValidacionDoc As New DataValidacionDocumentoIdentificativoMasivo("tbMaestroCliente", "IDCliente", lstIDs.ToArray, FilterType.Numeric)
+            Dim dtValidacionDoc As New DataValidacionDocumentoIdentificativoMasivo("tbMaestroCliente", "IDCliente", lstIDs.ToArray, FilterType.String)
 
             ' If the task returns Nothing, no prompt, log or refresh follows.
             Dim log As LogProcess = ExpertisApp.ExecuteTask(Of DataValidacionDocumentoIdentificativoMasivo, LogProcess)(AddressOf ValidacionDocumentoIdentificativoMasivo, dtValidacionDoc)
@@ -80,7 +80,7 @@ Public Class DocumentoIdentificativoProveedor
         If Not record Is Nothing AndAlso record.Rows.Count > 0 Then
 
             Dim lstIDs As List(Of Object) = (From rw As DataRow In record.AsEnumerable Select rw("IDProveedor")).Distinct.ToList()
-            Dim dtValidacionDoc As New DataValidacionDocumentoIdentificativoMasivo("tbMaestroProveedor", "IDProveedor", lstIDs.ToArray, FilterType.Numeric)
+            Dim dtValidacionDoc As New DataValidacionDocumentoIdentificativoMasivo("tbMaestroProveedor", "IDProveedor", lstIDs.ToArray, FilterType.String)
 
             Dim log As LogProcess = ExpertisApp.ExecuteTask(Of DataValidacionDocumentoIdentificativoMasivo, LogProcess)(AddressOf ValidacionDocumentoIdentificativoMasivo, dtValidacionDoc)
 

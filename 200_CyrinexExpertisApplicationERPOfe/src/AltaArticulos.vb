@@ -26,7 +26,7 @@ Public Class AltaArticulos
         Dim dtArticulos As DataTable = Me.Origen
         Dim objEstadoArticulo As ArticuloEstado
         Dim dtEstadoArticulos As DataTable
-        Dim oParam As Lornezo.Business.General.Parametro
+        Dim oParam As Business.General.Parametro
         Dim myRow As DataRow
         Dim cIvaPorDef, cUdInterna As String
 
@@ -51,7 +51,7 @@ Public Class AltaArticulos
                 End If
             End If
 
-            oParam = New Lornezo.Business.General.Parametro
+            oParam = New Business.General.Parametro
             cIvaPorDef = oParam.TipoIva
             cUdInterna = oParam.UdMedidaPred
 

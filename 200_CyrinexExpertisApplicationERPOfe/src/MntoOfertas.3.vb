@@ -117,13 +117,14 @@ Partial Public Class MntoOfertas
                 Dim msg As String = "Este proceso actualizará las condiciones comerciales del cliente " & Quoted(ulDescCliente.Text) & "."
                 ExpertisApp.GenerateMessage(msg, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If Length(advCliente.Text) > 0 Then
-                    ' The update is keyed on the offer ID. The client form opens for the
-                    ' IDCliente of the first returned row.
-                    Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Integer, DataTable)(AddressOf OfertaComercialCabecera.ActualizarCliente, CType(CurrentRow("IDOfertaComercial"), Integer))
-                    If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+                    ' The update is keyed on the offer ID; the client form opens for the offer's client.
+                    Dim log As Business.General.LogProcess = ExpertisApp.ExecuteTask(Of Integer(), Business.General.LogProcess)(AddressOf OfertaComercialCabecera.ActualizarCliente, New Integer() {CType(CurrentRow("IDOfertaComercial"), Integer)})
+                    If log.Errors.Length > 0 Then
+                        ExpertisApp.GenerateMessage(log.Errors(0).MessageError)
+                    Else
                         GotoRecord(9, Nothing, Nothing)
                         If ExpertisApp.GenerateMessage("Proceso terminado.|¿Desea abrir la ficha del cliente?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information, ControlChars.CrLf) = System.Windows.Forms.DialogResult.Yes Then
-                            ExpertisApp.OpenForm("MCLIENTE", New StringFilterItem("IDCliente", dt.Rows(0)("IDCliente")), Nothing, Nothing)
+                            ExpertisApp.OpenForm("MCLIENTE", New StringFilterItem("IDCliente", advCliente.Value), Nothing, Nothing)
                         End If
                     End If
                 End If

@@ -74,9 +74,9 @@ Partial Public Class MntoOfertas
 
         If frmMail.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim objMailOptions As New MailOptionsInfo
-            Dim DataCorreo As New Lornezo.Business.General.Correos.DataCorreos(Me.EntityName, ExpertisApp.Token.UserID)
+            Dim DataCorreo As New Business.General.Correos.DataCorreos(Me.EntityName, ExpertisApp.Token.UserID)
 
-            objMailOptions.SmtpServerConfig = ExpertisApp.ExecuteTask(Of Lornezo.Business.General.Correos.DataCorreos, SmtpServerInfo)(AddressOf Lornezo.Business.General.Correos.LoadSmtpServerInfo, DataCorreo)
+            objMailOptions.SmtpServerConfig = ExpertisApp.ExecuteTask(Of Business.General.Correos.DataCorreos, SmtpServerInfo)(AddressOf Business.General.Correos.LoadSmtpServerInfo, DataCorreo)
             objMailOptions.Mails = New EmailInfo(0) {}
             objMailOptions.Mails(0) = New EmailInfo
             objMailOptions.Mails(0).Email = frmMail.Para

@@ -56,6 +56,8 @@ CREATE OR REPLACE FUNCTION standin.len(text) RETURNS integer
     LANGUAGE sql IMMUTABLE AS 'SELECT length(rtrim($1))';
 CREATE OR REPLACE FUNCTION standin.charindex(text, text) RETURNS integer
     LANGUAGE sql IMMUTABLE AS 'SELECT strpos($2, $1)';
+CREATE OR REPLACE FUNCTION standin.round(double precision, integer) RETURNS double precision
+    LANGUAGE sql IMMUTABLE AS 'SELECT round($1::numeric, $2)::double precision';
 CREATE OR REPLACE FUNCTION standin.year(timestamp) RETURNS integer
     LANGUAGE sql IMMUTABLE AS 'SELECT extract(year FROM $1)::integer';
 CREATE OR REPLACE FUNCTION standin.month(timestamp) RETURNS integer

@@ -25,9 +25,10 @@ ALTER TABLE "tbCSB43Movimientos" ADD COLUMN IF NOT EXISTS "CodigoSaldo" integer,
     ADD COLUMN IF NOT EXISTS "IDPagosDudosos" varchar(4000),
     ADD COLUMN IF NOT EXISTS "IDRemesasDudosas" varchar(4000);
 
--- The movements to reconcile with their statement's bank account, own bank and ledger account.
+-- The movements to reconcile with their statement's bank account, own bank and ledger account;
+-- Status: the cell whose icon and button show the movement's state (the screen works it out).
 CREATE OR REPLACE VIEW "vCSB43Movimientos" AS
     SELECT m.*, c."IDBancoPropio", c."IDBanco", c."IDOficina", c."DigitoControl", c."Cuenta", c."CContable",
-           c."NombreFichero", c."FechaInicial", c."FechaFinal", c."ClaveDivisa"
+           c."NombreFichero", c."FechaInicial", c."FechaFinal", c."ClaveDivisa", CAST(NULL AS varchar(1)) AS "Status"
       FROM "tbCSB43Movimientos" m
       JOIN "tbCSB43Cabecera" c ON c."IDCSB43" = m."IDCSB43";

@@ -46,8 +46,8 @@ INSERT INTO tbpedidoventacabecera (idpedido, npedido, fechapedido, idcliente, ca
 VALUES (110001, 'PV011-1', '2026-02-20', 'CALCLI', 1, 1, 0) ON CONFLICT DO NOTHING;
 INSERT INTO tbpedidoventalinea (idlineapedido, idpedido, idarticulo, descarticulo, qpedida, qservida, precio, importe, estado, fechaentrega)
 VALUES (110001, 110001, 'CAL-VALV', 'Válvula de bola', 5, 5, 20, 100, 2, '2026-03-02') ON CONFLICT DO NOTHING;
-INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, fechaalbaran, idcliente, cambioa, cambiob, estado)
-VALUES (110001, 'AV011-1', '2026-03-05', 'CALCLI', 1, 1, 0) ON CONFLICT DO NOTHING;
+INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, fechaalbaran, idcliente, cambioa, cambiob, estado, idtipoalbaran)
+VALUES (110001, 'AV011-1', '2026-03-05', 'CALCLI', 1, 1, 0, 'A061') ON CONFLICT DO NOTHING;
 INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, idpedido, idlineapedido, idarticulo, descarticulo, qservida, precio, importe)
 VALUES (110001, 110001, 110001, 110001, 'CAL-VALV', 'Válvula de bola', 5, 20, 100) ON CONFLICT DO NOTHING;
 -- The supplier's current rating: grade A over last year.

@@ -99,3 +99,9 @@ SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001', t.text
        AS t (nombenum, nombmiembro, texto)
   JOIN xenumerate e ON e.nombenum = t.nombenum AND e.nombmiembro = t.nombmiembro
 ON CONFLICT DO NOTHING;
+
+-- The salesperson calendars (their Outlook synchronisation is 133 GlobalActionsOffice's).
+SELECT standin.seed_program('Empresa', 'CRM', 'CICALVENDEDOR', 'Calendario de Vendedores', 'Expertis.Application.ERP.Empresa',
+                            'Cyrinex.Expertis.Application.ERP.Empresa.CICalendarioVendedor');
+SELECT standin.seed_program('Empresa', 'CRM', 'CICALCITASVENDEDOR', 'Calendario de Citas', 'Expertis.Application.ERP.Empresa',
+                            'Cyrinex.Expertis.Application.ERP.Empresa.CICalendarioCitasVendedor');

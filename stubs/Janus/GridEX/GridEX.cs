@@ -14,7 +14,7 @@ using System.Windows.Forms;
 namespace Janus.Windows.GridEX
 {
     [DefaultEvent("SelectionChanged")]
-    public class GridEX : UserControl, ISupportInitialize
+    public partial class GridEX : UserControl, ISupportInitialize
     {
         internal readonly InnerGrid dgv;
         readonly Panel groupByBox;
@@ -389,7 +389,7 @@ namespace Janus.Windows.GridEX
             DataGridViewColumn dc;
             bool bound = props != null && !string.IsNullOrEmpty(c.DataMember) && props.Find(c.DataMember, true) != null;
             if (c.ActAsSelector) { dc = new DataGridViewCheckBoxColumn(); bound = false; }
-            else if (c.ColumnType == ColumnType.CheckBox || c.EditType == EditType.CheckBox) dc = new DataGridViewCheckBoxColumn { ThreeState = c.CheckBoxTriState };
+            else if (c.ColumnType == ColumnType.CheckBox || c.EditType == EditType.CheckBox) dc = new DataGridViewCheckBoxColumn { ThreeState = c.CheckBoxTriState, FalseValue = c.CheckBoxFalseValue, TrueValue = c.CheckBoxTrueValue };
             else if (c.ColumnType == ColumnType.Image) dc = new DataGridViewImageColumn();
             else if (c.ColumnType == ColumnType.Button || c.ButtonStyle == ButtonStyle.ButtonCell) dc = new DataGridViewButtonColumn { Text = c.ButtonText, UseColumnTextForButtonValue = c.ButtonText != null && !bound };
             else if ((c.EditType == EditType.Combo || c.EditType == EditType.DropDownList || c.EditType == EditType.MultiColumnCombo

@@ -169,7 +169,7 @@ namespace Janus.Windows.GridEX
     }
 
     /// <summary>A column of a grid table, found by key.</summary>
-    public class GridEXColumn : ICloneable
+    public partial class GridEXColumn : ICloneable
     {
         internal GridEXTable table;
         internal System.Windows.Forms.DataGridViewColumn dgvColumn;
@@ -198,6 +198,8 @@ namespace Janus.Windows.GridEX
         public string Caption { get { return caption ?? key; } set { caption = value; Changed(false); } }
         public string DataMember { get { return dataMember; } set { dataMember = value; Changed(true); } }
         public string Name { get { return key; } set { Key = value; } }
+        // Whether the column's table is grouped by this column (a group whose Column it is).
+        public bool IsGrouped { get { if (table == null) return false; foreach (GridEXGroup g in table.Groups) if (g.Column == this) return true; return false; } }
         public bool Visible
         {
             get { return visible; }
@@ -275,7 +277,7 @@ namespace Janus.Windows.GridEX
         public EditTarget EditTarget { get; set; }
         public AggregateFunction AggregateFunction { get { return aggregate; } set { aggregate = value; Changed(false); } }
         public GridEXDropDown DropDown { get; set; }
-        public bool Bound { get { return BoundMode == ColumnBoundMode.Bound; } }
+        public bool Bound { get { return BoundMode == ColumnBoundMode.Bound; } set { BoundMode = value ? ColumnBoundMode.Bound : ColumnBoundMode.Unbound; } }
         public Type DataType { get; set; }
         public TypeCode DataTypeCode { get; set; }
         public Type Type { get { return DataType; } set { DataType = value; } }

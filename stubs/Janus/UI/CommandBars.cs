@@ -304,7 +304,12 @@ namespace Janus.Windows.UI.CommandBars
                 foreach (UICommand c in List) if (string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)) return c;
                 // A bar's link to a manager command holds the sub-commands of its definition.
                 var link = owner as UICommand; var d = link?.Definition;
-                return d != null && d != link ? d.Commands[key] : null;
+                if (d != null && d != link) return d.Commands[key];
+                // The manager knows every command, also those added at run time under another
+                // command (the screens' actions under their actions menu).
+                if (owner is UICommandManager)
+                    foreach (UICommand c in List) { var sub = c.Commands[key]; if (sub != null) return sub; }
+                return null;
             }
         }
         public UICommand Add(UICommand c) { List.Add(c); return c; }

@@ -157,7 +157,7 @@ namespace Janus.Windows.UI.Dock
     }
 
     /// <summary>A panel: a caption and an inner container holding the controls.</summary>
-    public class UIPanel : UIPanelBase
+    public partial class UIPanel : UIPanelBase
     {
         UIPanelInnerContainer inner;
         public UIPanel() { }

@@ -1,0 +1,88 @@
+''' <summary>
+''' The sales statistics by month (142 EstadisticaAVAnos, EstadisticaFVAnos): what was delivered
+''' (delivery note lines) or invoiced (invoice lines) in a year, or in two years side by side, grouped
+''' as the report type chosen says, each row with its months (SEnero .. SDiciembre, STotalLinea; the
+''' second year's with the suffix 2), under the filters of the screen.
+''' </summary>
+Public NotInheritable Class EstadisticaVenta
+
+    Private Shared ReadOnly Meses() As String = {"Enero", "Febrero", "Marzo", "Abril", "Mayo", "Junio", "Julio", "Agosto", "Septiembre", "Octubre", "Noviembre", "Diciembre"}
+
+    ''' <summary>
+    ''' The report types the statistics offer (Tipo), each with the expressions of its key and
+    ''' description (ID, Descripcion) and how its rows group and sort (GroupBy, OrderBy): by
+    ''' customer, article, family, article type, customer's province and customer's country.
+    ''' </summary>
+    Public Shared Function Tipos() As DataTable
+        Dim dt As New DataTable
+        For Each c As String In New String() {"Tipo", "ID", "Descripcion", "GroupBy", "OrderBy"}
+            dt.Columns.Add(c, GetType(String))
+        Next
+        dt.Rows.Add("Cliente", "tbMaestroCliente.IDCliente", "tbMaestroCliente.DescCliente", "tbMaestroCliente.IDCliente, tbMaestroCliente.DescCliente", "tbMaestroCliente.IDCliente")
+        dt.Rows.Add("Artículo", "tbMaestroArticulo.IDArticulo", "tbMaestroArticulo.DescArticulo", "tbMaestroArticulo.IDArticulo, tbMaestroArticulo.DescArticulo", "tbMaestroArticulo.IDArticulo")
+        dt.Rows.Add("Familia", "tbMaestroFamilia.IDFamilia", "tbMaestroFamilia.DescFamilia", "tbMaestroFamilia.IDFamilia, tbMaestroFamilia.DescFamilia", "tbMaestroFamilia.IDFamilia")
+        dt.Rows.Add("Tipo de Artículo", "tbMaestroTipoArticulo.IDTipo", "tbMaestroTipoArticulo.DescTipo", "tbMaestroTipoArticulo.IDTipo, tbMaestroTipoArticulo.DescTipo", "tbMaestroTipoArticulo.IDTipo")
+        dt.Rows.Add("Provincia", "tbMaestroCliente.Provincia", "tbMaestroCliente.Provincia", "tbMaestroCliente.Provincia", "tbMaestroCliente.Provincia")
+        dt.Rows.Add("País", "tbMaestroPais.IDPais", "tbMaestroPais.DescPais", "tbMaestroPais.IDPais, tbMaestroPais.DescPais", "tbMaestroPais.IDPais")
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The rows of the statistics: the select of the type's key and description, the months of the
+    ''' field totalled (an amount or a quantity of the lines) for each year, over the lines of the
+    ''' documents (lines', header's table, its date and key) of those years that pass the filters.
+    ''' </summary>
+    Friend Shared Function PorMeses(ByVal TablaLinea As String, ByVal TablaCabecera As String, ByVal ClaveCabecera As String, ByVal CampoFecha As String, _
+                                    ByVal CampoSelect As String, ByVal CampoATotalizar As String, ByVal filtro As Filter, ByVal Años() As Integer, _
+                                    ByVal GroupBy As String, ByVal OrderBy As String, Optional ByVal JoinExtra As String = "") As DataTable
+        Dim fecha As String = TablaCabecera & "." & CampoFecha
+        Dim campos As New System.Text.StringBuilder(CampoSelect)
+        For a As Integer = 0 To Años.Length - 1
+            Dim sufijo As String = If(a = 0, String.Empty, CStr(a + 1))
+            Dim año As Integer = Años(a)
+            For m As Integer = 1 To 12
+                campos.AppendFormat(", SUM(CASE WHEN YEAR({0}) = {1} AND MONTH({0}) = {2} THEN {3} ELSE 0 END) AS S{4}{5}", fecha, año, m, CampoATotalizar, Meses(m - 1), sufijo)
+            Next
+            campos.AppendFormat(", SUM(CASE WHEN YEAR({0}) = {1} THEN {2} ELSE 0 END) AS STotalLinea{3}", fecha, año, CampoATotalizar, sufijo)
+        Next
+        Dim desde As Integer = Años.Min(), hasta As Integer = Años.Max()
+        filtro.Add(New DateFilterItem(fecha, FilterOperator.GreaterThanOrEqual, New Date(desde, 1, 1)))
+        filtro.Add(New DateFilterItem(fecha, FilterOperator.LessThan, New Date(hasta + 1, 1, 1)))
+        Dim sql As String = "SELECT " & campos.ToString() & _
+            " FROM " & TablaLinea & " INNER JOIN " & TablaCabecera & " ON " & TablaCabecera & "." & ClaveCabecera & " = " & TablaLinea & "." & ClaveCabecera & _
+            " LEFT JOIN tbMaestroCliente ON tbMaestroCliente.IDCliente = " & TablaCabecera & ".IDCliente" & _
+            " LEFT JOIN tbMaestroPais ON tbMaestroPais.IDPais = tbMaestroCliente.IDPais" & _
+            " LEFT JOIN tbMaestroArticulo ON tbMaestroArticulo.IDArticulo = " & TablaLinea & ".IDArticulo" & _
+            " LEFT JOIN tbMaestroFamilia ON tbMaestroFamilia.IDTipo = tbMaestroArticulo.IDTipo AND tbMaestroFamilia.IDFamilia = tbMaestroArticulo.IDFamilia" & _
+            " LEFT JOIN tbMaestroTipoArticulo ON tbMaestroTipoArticulo.IDTipo = tbMaestroArticulo.IDTipo" & JoinExtra & _
+            " WHERE " & AdminData.ComposeFilter(filtro) & _
+            " GROUP BY " & GroupBy & " ORDER BY " & OrderBy
+        Return AdminData.GetData(sql, False, False)
+    End Function
+
+    ''' <summary>
+    ''' The screen's filters on the article, the customer and its country, empty values left out;
+    ''' enumBoolean.NoInicializado leaves a yes/no filter off.
+    ''' </summary>
+    Friend Shared Function Filtros(ByVal IDTipo As String, ByVal IDFamilia As String, ByVal IDSubfamilia As String, ByVal IDArticulo As String, _
+                                   ByVal IDCliente As String, ByVal IDGrupoCliente As String, ByVal IDMercado As String, ByVal Provincia As String, _
+                                   ByVal IDZona As String, ByVal IDPais As String, ByVal CEE As Integer, ByVal Extranjero As Integer, _
+                                   ByVal EmpresaGrupo As Integer) As Filter
+        Dim f As New Filter
+        If Length(IDTipo) > 0 Then f.Add(New StringFilterItem("tbMaestroArticulo.IDTipo", IDTipo))
+        If Length(IDFamilia) > 0 Then f.Add(New StringFilterItem("tbMaestroArticulo.IDFamilia", IDFamilia))
+        If Length(IDSubfamilia) > 0 Then f.Add(New StringFilterItem("tbMaestroArticulo.IDSubfamilia", IDSubfamilia))
+        If Length(IDArticulo) > 0 Then f.Add(New StringFilterItem("tbMaestroArticulo.IDArticulo", IDArticulo))
+        If Length(IDCliente) > 0 Then f.Add(New StringFilterItem("tbMaestroCliente.IDCliente", IDCliente))
+        If Length(IDGrupoCliente) > 0 Then f.Add(New StringFilterItem("tbMaestroCliente.IDGrupoCliente", IDGrupoCliente))
+        If Length(IDMercado) > 0 Then f.Add(New StringFilterItem("tbMaestroCliente.IDMercado", IDMercado))
+        If Length(Provincia) > 0 Then f.Add(New StringFilterItem("tbMaestroCliente.Provincia", Provincia))
+        If Length(IDZona) > 0 Then f.Add(New StringFilterItem("tbMaestroCliente.IDZona", IDZona))
+        If Length(IDPais) > 0 Then f.Add(New StringFilterItem("tbMaestroCliente.IDPais", IDPais))
+        If CEE <> CInt(enumBoolean.NoInicializado) Then f.Add(New BooleanFilterItem("tbMaestroPais.CEE", CEE = CInt(enumBoolean.Si)))
+        If Extranjero <> CInt(enumBoolean.NoInicializado) Then f.Add(New BooleanFilterItem("tbMaestroPais.Extranjero", Extranjero = CInt(enumBoolean.Si)))
+        If EmpresaGrupo <> CInt(enumBoolean.NoInicializado) Then f.Add(New BooleanFilterItem("tbMaestroCliente.EmpresaGrupo", EmpresaGrupo = CInt(enumBoolean.Si)))
+        Return f
+    End Function
+
+End Class

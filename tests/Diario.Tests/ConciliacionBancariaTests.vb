@@ -1,0 +1,45 @@
+' 023 Diario: the bank reconciliation (MNTOCONBAN) on the seeded statement of the own bank DIABAN,
+' opened as the bulk reading of statements opens it (the statement's account): choosing a movement
+' shows in the detail what it is reconciled with, its journal entry, or its doubtful candidates.
+<TestFixture()> Public Class ConciliacionBancariaTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Pantallas.Cerrar()
+    End Sub
+
+    <Test()> Public Sub ElMovimientoElegidoMuestraConQueEstaConciliado()
+        Dim ht As New Hashtable
+        ht("IDBanco") = "2300"
+        ht("IDOficina") = "0001"
+        ht("DigitoControl") = "00"
+        ht("Cuenta") = "0000000001"
+        ht("IDCSB43") = 230001
+        Dim form As Form = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOCONBAN", Nothing, ht, Nothing))
+        ' Every movement, processed or not, with the detail panel on its journal tab.
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboProcesados").Value = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumProcesados.SinFiltro)
+        Dim movimientos As GridEX = Pantallas.Campo(Of GridEX)(form, "GridMovimientos")
+        Pantallas.SinMensajes(Sub() movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", "230001"))
+        Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(form, "cmdMostrarDetalle").PerformClick())
+        Dim tabs As Janus.Windows.UI.Tab.UITab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITab)(form, "TabProcesados")
+        Pantallas.SinMensajes(Sub() tabs.SelectedTab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITabPage)(form, "TabPageDiario"))
+
+        ' The collected sale: the lines of the entry its bank line (reconciled) belongs to.
+        Dim diario As GridEX = Pantallas.Campo(Of GridEX)(form, "GridDiarioContable")
+        CollectionAssert.AreEquivalent({"230001", "230002"}, Pantallas.Columna(diario, "IDApunte"))
+
+        ' The pending charge: the doubtful entries' tab, with the entry of its candidate line.
+        Pantallas.SinMensajes(Sub() movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", "230002"))
+        Dim dudosos As GridEX = Pantallas.Campo(Of GridEX)(form, "GridApuntesDudosos")
+        CollectionAssert.AreEquivalent({"230001", "230002"}, Pantallas.Columna(dudosos, "IDApunte"))
+    End Sub
+
+End Class

@@ -1,0 +1,141 @@
+' 023 Diario: the journal screens (Contabilidad > Diario, Plan Contable, Consultas, Balances,
+' Presupuestos, Conciliación Bancaria, Consolidación) opened from their seeded menu items on the
+' seeded year DIA24; then the accounting flow they rest on: a predefined entry simulated and posted,
+' the trial balance, the result regularisation, the renumbering of entries and the bank statement
+' header check of the reconciliation.
+<TestFixture()> Public Class DiarioTests
+
+    Private Const Ejercicio As String = "DIA24"
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Pantallas.Cerrar()
+    End Sub
+
+    Private Shared Function Apuntes(ByVal nAsiento As Integer) As DataTable
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEjercicio", Ejercicio))
+        f.Add(New NumberFilterItem("NAsiento", nAsiento))
+        Return New DiarioContable().Filter(f, "IDApunte")
+    End Function
+
+    Private Shared Sub BorrarAsiento(ByVal nAsiento As Integer)
+        Dim bo As New DiarioContable
+        bo.Delete(Apuntes(nAsiento))
+    End Sub
+
+    ' One test per screen program: it opens from its menu item without a message.
+    <TestCase("CIDIARIO"), TestCase("CIDI_ANA"), TestCase("CIDI_EXP"),
+     TestCase("CINOTASAS"), TestCase("MASIPRED"), TestCase("MEJERCONT"), TestCase("MPLAN"), TestCase("MCIERRE"),
+     TestCase("CIEXTRA"), TestCase("CIEXTRCLI"), TestCase("CIEXTRPROV"), TestCase("MBALPERS"),
+     TestCase("MCAMBPATR"), TestCase("MCTASPATR"), TestCase("MESTINGGAS"), TestCase("MPRC"), TestCase("MCENPR"),
+     TestCase("MAGRPR"), TestCase("MNTOCONBAN"), TestCase("MLECCSB43"), TestCase("CONBANFECHA"), TestCase("CONBANMASIVA"),
+     TestCase("CIDI_CON"), TestCase("CIDI_CONANA"), TestCase("CIDI_ELI")>
+    Public Sub ElProgramaAbreDesdeSuMenu(ByVal [alias] As String)
+        Dim form As Form = Pantallas.Abrir([alias])
+        Assert.IsNotNull(form, [alias])
+    End Sub
+
+    ' These queries run as the screen opens (the query screens' first query comes before their Load)
+    ' and need a year the menu gives them none of: the screen opens asking for it, and only for it.
+    <TestCase("CIREGDIV"), TestCase("CUENTAACU"), TestCase("CICONSOLFACT")>
+    Public Sub ElProgramaAbrePidiendoElEjercicio(ByVal [alias] As String)
+        Dim form As Form = Nothing
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() form = ShellSession.OpenProgram([alias]), DialogResult.OK)
+        Assert.IsNotNull(form, [alias])
+        Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+        StringAssert.Contains("Ejercicio", textos(0))
+    End Sub
+
+    <Test()> Public Sub ElPlanContableMuestraLasCuentasDelEjercicio()
+        Dim plan As DataTable = New PlanContable().Filter(New StringFilterItem("IDEjercicio", Ejercicio))
+        Assert.AreEqual(5, plan.Rows.Count)
+        Dim form As Form = Pantallas.Abrir("MPLAN")
+        Assert.IsNotNull(form)
+    End Sub
+
+    ' The predefined purchase (250 to 600, 250 from 572) simulated on 2024-02-10 and posted from the
+    ' simulation (Aceptar): a new balanced entry of the year with both lines.
+    <Test()> Public Sub ElAsientoPredefinidoSeSimulaYSeContabiliza()
+        Dim antes As Integer = New DiarioContable().Filter(New StringFilterItem("IDEjercicio", Ejercicio)).Rows.Count
+        Dim info As New DataSimulacionContableInfoPredefinido("DIACOMP", CDate("2024-02-10"), Cyrinex.Expertis.Business.BusinessEnum.enumDiarioTipoApunte.Manual)
+        info.IDEjercicio = Ejercicio
+        info.Caption = "Simulación Contable - ASIENTO PREDEFINIDO -"
+        Dim form As Form = Nothing
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() form = ExpertisApp.OpenForm("CISIMUCONT", Nothing, info, Nothing), DialogResult.OK)
+        CollectionAssert.IsEmpty(textos)
+        Dim grid As Janus.Windows.GridEX.GridEX = Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(form, "Grid")
+        Dim simulados As DataTable = CType(grid.DataSource, DataTable)
+        Assert.AreEqual(2, simulados.Rows.Count)
+        Assert.AreEqual(0, simulados.AsEnumerable.Sum(Function(r) CDbl(r("ImpApunteA"))), 0.001)
+
+        textos = Pantallas.Responder(Sub() Pantallas.Comando(form, "Aceptar"), DialogResult.OK)
+        CollectionAssert.IsEmpty(textos)
+        Dim despues As DataTable = New DiarioContable().Filter(New StringFilterItem("IDEjercicio", Ejercicio))
+        Assert.AreEqual(antes + 2, despues.Rows.Count)
+        Dim nuevos = despues.AsEnumerable.Where(Function(r) CStr(r("IDCContable")) = "600000001").ToList
+        Assert.AreEqual(1, nuevos.Count)
+        Assert.AreEqual(250, CDbl(nuevos(0)("ImpApunteA")), 0.001)
+        BorrarAsiento(CInt(nuevos(0)("NAsiento")))
+    End Sub
+
+    ' The trial balance of the year: the bank takes the 1000 on the debit side, the sales the 1000 on
+    ' the credit side, and group 5 adds up its accounts.
+    <Test()> Public Sub LasSumasYSaldosSumanDebeYHaberPorCuentaYMayor()
+        Dim d As New DiarioContable.DataCuentaDebeHaber(Ejercicio, True, 0, 14, True, False, False, False, False, False, True)
+        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of DiarioContable.DataCuentaDebeHaber, DataTable)(AddressOf DiarioContable.CuentaDebeHaber, d)
+        Dim banco As DataRow = dt.Select("Cuenta = '572000001'")(0)
+        Assert.AreEqual(1000, CDbl(banco("ImpDebeA")), 0.001)
+        Assert.AreEqual(0, CDbl(banco("ImpHaberA")), 0.001)
+        Dim ventas As DataRow = dt.Select("Cuenta = '700000001'")(0)
+        Assert.AreEqual(1000, CDbl(ventas("ImpHaberA")), 0.001)
+        Assert.AreEqual(-1000, CDbl(ventas("SaldoA")), 0.001)
+        Assert.AreEqual(1000, CDbl(dt.Select("Cuenta = '5'")(0)("SaldoA")), 0.001)
+        Assert.AreEqual(0, dt.Select("Nivel > 1").AsEnumerable.Sum(Function(r) CDbl(r("SaldoA"))), 0.001)
+    End Sub
+
+    ' The result regularisation leaves the sales account at zero and takes its balance to 129.
+    <Test()> Public Sub LaRegularizacionLlevaLosGrupos6y7AlResultado()
+        Dim n As Integer = ExpertisApp.ExecuteTask(Of DiarioContable.DataAsientoRegularizacion, Integer)(AddressOf DiarioContable.AsientoRegularizacion,
+                              New DiarioContable.DataAsientoRegularizacion(Ejercicio, 900, CDate("2024-12-31"), "129000000"))
+        Try
+            Assert.AreEqual(2, n)
+            Dim lineas As DataTable = Apuntes(900)
+            Assert.AreEqual(1000, CDbl(lineas.Select("IDCContable = '700000001'")(0)("ImpApunteA")), 0.001)
+            Assert.AreEqual(-1000, CDbl(lineas.Select("IDCContable = '129000000'")(0)("ImpApunteA")), 0.001)
+        Finally
+            BorrarAsiento(900)
+        End Try
+    End Sub
+
+    ' Renumbering from entry 1 to 50 moves the seeded entry's two lines to 50, and back.
+    <Test()> Public Sub LosAsientosSeRenumeranDesdeElNumeroDado()
+        Dim n As Integer = ExpertisApp.ExecuteTask(Of DiarioContable.DataRenumerarAsientos, Integer)(AddressOf DiarioContable.RenumerarAsientos,
+                              New DiarioContable.DataRenumerarAsientos(Ejercicio, 1, 50, "NAsiento"))
+        Try
+            Assert.AreEqual(1, n)
+            Assert.AreEqual(2, Apuntes(50).Rows.Count)
+            Assert.AreEqual(0, Apuntes(1).Rows.Count)
+        Finally
+            ExpertisApp.ExecuteTask(Of DiarioContable.DataRenumerarAsientos, Integer)(AddressOf DiarioContable.RenumerarAsientos,
+                              New DiarioContable.DataRenumerarAsientos(Ejercicio, 50, 1, "NAsiento"))
+        End Try
+        Assert.AreEqual(2, Apuntes(1).Rows.Count)
+    End Sub
+
+    ' The reconciliation reads a statement file only when its account header (record 11) is of an
+    ' own bank; the statement's last date comes from it.
+    <Test()> Public Sub ElFicheroDelExtractoSeAceptaSoloConLaCabeceraDeLaCuenta()
+        Dim fecha As Date
+        Assert.IsFalse(CSB43Fichero.ValidarFicheroIntroducido("22 no es una cabecera", fecha))
+        Assert.IsFalse(CSB43Fichero.ValidarFicheroIntroducido("11" & "9999" & "9999" & "9999999999" & "240101" & "240131", fecha))
+    End Sub
+
+End Class

@@ -1,0 +1,115 @@
+' 045 OrdenFabricacion: the work order queries opened from their menu items (Producción > Órdenes de
+' fabricación), each showing the seeded order OF045-0001 (990450) through its own view: the factory
+' situation, by centre, the orders' progress, the sales orders sent to the factory, the production
+' reports with their rejected and doubtful parts, the lots given to the components and the real cost;
+' and the closing of orders, which closes OF045-0002 (990460), all of it made.
+<TestFixture()> Public Class OrdenFabricacionConsultasTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    ''' <summary>Opens the query of the menu item, runs it, and gives the values of a column of its rows.</summary>
+    Private Shared Function Consulta(ByVal [alias] As String, ByVal columna As String) As List(Of String)
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir([alias]), Cyrinex.Expertis.Engine.UI.CIMnto)
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Comando(form, "ExecuteQuery"), System.Windows.Forms.DialogResult.OK)
+            Assert.IsEmpty(textos, [alias] & ": " & String.Join(" | ", textos))
+            Return Pantallas.Columna(form.Grid, columna)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Function
+
+    <Test()> Public Sub CISituacionFabricaMuestraLaOrdenYLoQueLeFalta()
+        CollectionAssert.Contains(Consulta("SITFABRICA", "NOrden"), "OF045-0001")
+    End Sub
+
+    <Test()> Public Sub CISituacionFabricaCentroMuestraLaOperacionDeLaOrden()
+        CollectionAssert.Contains(Consulta("CISITFABCEN", "NOrden"), "OF045-0001")
+    End Sub
+
+    <Test()> Public Sub MntoCIAvanceOrdenMuestraElAvanceDeLaOperacion()
+        CollectionAssert.Contains(Consulta("CIAVANCEOF", "NOrden"), "OF045-0001")
+    End Sub
+
+    <Test()> Public Sub MntoCIPedidoAFabricaMuestraElPedidoDeLaOrden()
+        CollectionAssert.Contains(Consulta("CIPEDFABRICA", "NOrigen"), "PV045-0001")
+    End Sub
+
+    <Test()> Public Sub MntoCIPartesTrabajoMuestraElParteDeLaOrden()
+        CollectionAssert.Contains(Consulta("CIPARTESTRAB", "NOrden"), "OF045-0001")
+    End Sub
+
+    <Test()> Public Sub MntoCIPartesRechazoMuestraLaCausaDelRechazo()
+        CollectionAssert.Contains(Consulta("CIPARTESRECH", "IDCausaRechazo"), "R045")
+    End Sub
+
+    <Test()> Public Sub MntoCIPartesDudosasMuestraLaPiezaDudosa()
+        CollectionAssert.Contains(Consulta("CIPARTESDUD", "IDCausaRechazo"), "R045")
+    End Sub
+
+    <Test()> Public Sub CIOrdenEstructuraLotesMuestraElLoteDelComponente()
+        CollectionAssert.Contains(Consulta("CIOFESTLOT", "Lote"), "L045")
+    End Sub
+
+    <Test()> Public Sub CICosteRealOFMuestraLasOrdenesTerminadas()
+        CollectionAssert.DoesNotContain(Consulta("CICOSTEREALOF", "NOrden"), "OF045-0001", "only finished orders have a real cost")
+    End Sub
+
+    <Test()> Public Sub MntoCierreOFTerminaLaOrdenMarcadaConSuFechaDeCierre()
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("MCIERREOF"), Cyrinex.Expertis.Engine.UI.CIMnto)
+        Try
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            CollectionAssert.Contains(Pantallas.Columna(form.Grid, "NOrden"), "OF045-0002")
+            Pantallas.Marcar(form, "NOrden", "OF045-0002")
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Cierre de OF", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+            CollectionAssert.AreEqual({"Se han cerrado las órdenes seleccionadas."}, textos)
+            Dim orden As DataRow = New OrdenFabricacion().SelOnPrimaryKey(990460).Rows(0)
+            Assert.AreEqual(CInt(enumofEstado.Terminada), orden("Estado"))
+            Assert.AreEqual(Date.Today, CDate(orden("FechaFinReal")).Date)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub ReimpresionEtiquetaMuestraLasEtiquetasDelParte()
+        CollectionAssert.Contains(Consulta("REIMPETIQOF", "NOrden"), "OF045-0001")
+    End Sub
+
+    <Test()> Public Sub CIInventarioEnCursoValoraLaOperacionDeLaOrdenEmpezada()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CIINVCURSO"), Cyrinex.Expertis.Engine.UI.CIMnto)
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Dim fila As Integer = Pantallas.Fila(form.Grid, "NOrden", "OF045-0001")
+            Assert.GreaterOrEqual(fila, 0)
+            form.Grid.Row = fila
+            ' Its report: 1 hour of machine at 30 and 2 of labour at 20 (the bench P045C).
+            Dim esperado As Double = 1 * 30 + 2 * 20
+            Assert.AreEqual(esperado, CDbl(form.Grid.GetValue("ValorRealOpe")), 0.0001)
+            Assert.AreEqual(esperado, CDbl(form.Grid.GetValue("ValorRealTotal")), 0.0001)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub MntoValeMaterialesSacaElMaterialMarcadoDelStockALaOrden()
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("MVALEMAT"), Cyrinex.Expertis.Engine.UI.CIMnto)
+        Try
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            ' Only OF045-0003 issues its material by voucher.
+            CollectionAssert.AreEqual({"OF045-0003"}, Pantallas.Columna(form.Grid, "NOrden").Distinct().ToList())
+            Pantallas.Marcar(form, "NOrden", "OF045-0003")
+            Pantallas.Accion(form, "Sacar Material", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+            Assert.AreEqual(6, CDbl(New OrdenEstructura().SelOnPrimaryKey(990471).Rows(0)("QConsumida")), "the 6 boards it needed are consumed")
+            Assert.AreEqual(44, CDbl(New ArticuloAlmacen().SelOnPrimaryKey("P045-TABLERO", "A4ALM").Rows(0)("StockFisico")), "and left the warehouse")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class

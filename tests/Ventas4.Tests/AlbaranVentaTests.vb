@@ -1,0 +1,142 @@
+' 002 AlbaranVenta: the sales delivery note screen (MALB, Ventas > Albaranes) and its queries, opened
+' from their menu items in the Shell over the seeded notes AV-V002-1/2 of customer V002CLI (the second
+' delivered through distributor V002DIS) and order PV-V002-1 (db/app/seed/50_002_AlbaranVenta.sql);
+' then the rules the notes' jobs rest on.
+<TestFixture()> Public Class AlbaranVentaTests
+
+    Private Const IDAlbaran As Integer = 990021
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Pantallas.Cerrar()
+    End Sub
+
+    Private Shared Function Lineas(ByVal form As Form) As Grid
+        Return Pantallas.Campo(Of Grid)(form, "GridLineaAlbaran")
+    End Function
+
+    Private Shared Function StockFisico() As Double
+        Return CDbl(Nz(New ArticuloAlmacen().SelOnPrimaryKey("V002-ART", "V002ALM").Rows(0)("StockFisico"), 0))
+    End Function
+
+    <Test()> Public Sub MntoAlbaranVentaMuestraElAlbaranConSusLineasYGuardaSuReferencia()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
+        Assert.AreEqual("AV-V002-1", CStr(form.CurrentRow("NAlbaran")))
+        CollectionAssert.AreEquivalent({"990023"}, Pantallas.Columna(Lineas(form), "IDLineaAlbaran"))
+
+        form.CurrentRow("SuAlbaran") = "SU-V002"
+        Pantallas.SinMensajes(Sub() form.UpdateData())
+
+        Assert.AreEqual("SU-V002", New AlbaranVentaCabecera().SelOnPrimaryKey(IDAlbaran).Rows(0)("SuAlbaran"))
+    End Sub
+
+    <Test()> Public Sub UnAlbaranNuevoTomaSuNumeroDelContadorYSuLineaSuImporteYSaleDelStock()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.GetType().GetMethod("AddNewRecord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing))
+        Dim id As Integer = CInt(form.CurrentRow("IDAlbaran"))
+        form.CurrentRow("IDCliente") = "V002CLI"
+        Dim dtLin As DataTable = DirectCast(Lineas(form).DataSource, DataTable)
+        Dim lin As DataRow = dtLin.NewRow()
+        lin("IDAlbaran") = id
+        lin("IDArticulo") = "V002-ART"
+        lin("DescArticulo") = "Tornillo hexagonal"
+        lin("IDAlmacen") = "V002ALM"
+        lin("IDUdMedida") = "V002U"
+        lin("QServida") = 4
+        lin("Precio") = 2.5
+        lin("Dto1") = 10
+        dtLin.Rows.Add(lin)
+        Pantallas.SinMensajes(Sub() form.UpdateData())
+
+        Dim cab As DataTable = New AlbaranVentaCabecera().SelOnPrimaryKey(id)
+        StringAssert.StartsWith("AV", CStr(cab.Rows(0)("NAlbaran")), "the number of the default counter AV002")
+        Dim guardadas As DataTable = New AlbaranVentaLinea().Filter(New NumberFilterItem("IDAlbaran", id))
+        Assert.AreEqual(9, CDbl(guardadas.Rows(0)("Importe")), 0.0001, "4 x 2.5 less 10 %")
+        Assert.AreEqual(4, CDbl(guardadas.Rows(0)("QInterna")), 0.0001)
+
+        ' Its stock movement: the note's line goes out of its warehouse.
+        Dim antes As Double = StockFisico()
+        ExpertisApp.ExecuteTask(Of Integer, StockUpdateData())(AddressOf AlbaranVentaCabecera.ActualizarStockAlbaran, id)
+        Assert.AreEqual(antes - 4, StockFisico(), 0.0001)
+        Assert.AreEqual(CInt(enumavlEstadoStock.avlActualizado), CInt(New AlbaranVentaLinea().Filter(New NumberFilterItem("IDAlbaran", id)).Rows(0)("EstadoStock")))
+    End Sub
+
+    <Test()> Public Sub UnAlbaranSinClienteNoSeGuarda()
+        Dim cab As New AlbaranVentaCabecera
+        Dim dt As DataTable = cab.AddNew()
+        Dim dr As DataRow = dt.NewRow
+        dt.Rows.Add(dr)
+        Dim ex As Exception = Assert.Catch(Of Exception)(Sub() cab.Update(dt))
+        StringAssert.Contains("Cliente", ex.Message)
+    End Sub
+
+    <Test()> Public Sub ElPedidoSeAlbaranaEnUnAlbaranYSusLineasSalenDelStock()
+        ' A note of the order's customer, then the order's line delivered into it (the order's run).
+        Dim cab As New AlbaranVentaCabecera
+        Dim dt As DataTable = cab.AddNewForm()
+        dt.Rows(0)("IDCliente") = "V002CLI"
+        cab.Update(dt)
+        Dim id As Integer = CInt(dt.Rows(0)("IDAlbaran"))
+        Dim info As New CrearAlbaranVentaInfo With {.IDPedido = 990025, .IDLinea = 990026, .IDCliente = "V002CLI", .Cantidad = 8}
+        Dim antes As Double = StockFisico()
+        Dim log As AlbaranLogProcess = CType(New DataEngine().RunProcess(GetType(PrcAlbaranPedidoEnAlbaranExistente), New DataPedidoAlbaranar(id, New CrearAlbaranVentaInfo() {info})), AlbaranLogProcess)
+
+        Dim lineas As DataTable = New AlbaranVentaLinea().Filter(New NumberFilterItem("IDAlbaran", id))
+        Assert.AreEqual(1, lineas.Rows.Count)
+        Assert.AreEqual(990026, CInt(lineas.Rows(0)("IDLineaPedido")))
+        Assert.AreEqual(8, CDbl(lineas.Rows(0)("QServida")), 0.0001)
+        Assert.AreEqual(16, CDbl(New AlbaranVentaCabecera().SelOnPrimaryKey(id).Rows(0)("BaseImponible")), 0.0001)
+        ExpertisApp.ExecuteTask(Of Integer, StockUpdateData())(AddressOf AlbaranVentaCabecera.ActualizarStockAlbaran, id)
+        Assert.AreEqual(antes - 8, StockFisico(), 0.0001)
+    End Sub
+
+    <Test()> Public Sub GastosDistribucionMuestraLaEntregaYGeneraSuAbonoAlDistribuidor()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIGASTDIST"), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Pantallas.Marcar(form, "IDAlbaranEntrega", "990022")
+        Pantallas.Accion(form, "Generar Albarán Abono", Function(f As Form, texto As String) DialogResult.OK)
+
+        Dim entrega As DataRow = New AlbaranVentaCabecera().SelOnPrimaryKey(990022).Rows(0)
+        Assert.IsFalse(entrega.IsNull("IDAlbaranAbono"))
+        Dim abono As DataRow = New AlbaranVentaCabecera().SelOnPrimaryKey(entrega("IDAlbaranAbono")).Rows(0)
+        Assert.AreEqual("V002DIS", abono("IDCliente"))
+        Dim lin As DataRow = New AlbaranVentaLinea().Filter(New NumberFilterItem("IDAlbaran", abono("IDAlbaran"))).Rows(0)
+        Assert.AreEqual(-15, CDbl(lin("QServida")), 0.0001)
+        Assert.AreEqual(-36.3, CDbl(abono("ImpTotal")), 0.0001)
+    End Sub
+
+    <Test()> Public Sub UnAlbaranSinDistribuidorNoSeAbona()
+        Dim ex As Exception = Assert.Catch(Of Exception)(Sub() Call New DataEngine().RunProcess(GetType(PrcAlbaranarEntregasDistrib), New DataPrcCrearAlbaranVentaAbono(CObj(IDAlbaran))))
+        StringAssert.Contains("distribuidor", ex.Message)
+    End Sub
+
+    <Test()> Public Sub GastosPendientesMuestraLosAlbaranesSinFacturasDeGastos()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIGASTPEND"), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDAlbaran"), CStr(IDAlbaran))
+    End Sub
+
+    <Test()> Public Sub SeguimientoArticulosVentaMuestraLasLineasVendidas()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("CISEGARTV"), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDLineaAlbaran"), "990023")
+    End Sub
+
+    <Test()> Public Sub NotaTransportistaMuestraLosAlbaranes()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("NOTATRANSP"), CIMnto)
+        ' The notes of any company, whatever the company of their carrier's note or DAA.
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaNota").Value = Nothing
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaDAA").Value = Nothing
+        Pantallas.SinMensajes(Sub() form.Execute())
+                CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDAlbaran"), CStr(IDAlbaran))
+    End Sub
+
+End Class
