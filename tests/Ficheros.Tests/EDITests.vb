@@ -10,12 +10,6 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
     Private carpeta As String
 
     <OneTimeSetUp()> Public Sub Abrir()
-        ' The EDI file models' expressions are compiled at run time by Mono's VBCodeProvider, which
-        ' runs "vbnc": the stand-in in stubs/vbnc when the PATH has none (as FicherosTests does).
-        Dim vbnc As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "vbnc"))
-        If Directory.Exists(vbnc) AndAlso Not Environment.GetEnvironmentVariable("PATH").Contains(vbnc) Then
-            Environment.SetEnvironmentVariable("PATH", vbnc & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
-        End If
         ShellSession.Open()
     End Sub
 

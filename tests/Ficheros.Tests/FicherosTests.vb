@@ -4,12 +4,6 @@
 <TestFixture()> Public Class FicherosTests
 
     <OneTimeSetUp()> Public Sub Abrir()
-        ' The templates' expressions are compiled at run time by Mono's VBCodeProvider, which runs
-        ' "vbnc": the stand-in in stubs/vbnc when the PATH has none.
-        Dim vbnc As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "vbnc"))
-        If Directory.Exists(vbnc) AndAlso Not Environment.GetEnvironmentVariable("PATH").Contains(vbnc) Then
-            Environment.SetEnvironmentVariable("PATH", vbnc & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
-        End If
         ShellSession.Open()
     End Sub
 

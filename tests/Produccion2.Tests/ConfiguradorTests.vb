@@ -6,12 +6,6 @@ Imports Cyrinex.Expertis.Business.Configurador
 <TestFixture()> Public Class ConfiguradorPantallasTests
 
     <OneTimeSetUp()> Public Sub Abrir()
-        ' The evaluator's formulas are compiled at run time by Mono's VBCodeProvider, which runs
-        ' "vbnc": the stand-in in stubs/vbnc when the PATH has none.
-        Dim vbnc As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "vbnc"))
-        If IO.Directory.Exists(vbnc) AndAlso Not Environment.GetEnvironmentVariable("PATH").Contains(vbnc) Then
-            Environment.SetEnvironmentVariable("PATH", vbnc & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
-        End If
         ShellSession.Open()
     End Sub
 

@@ -17,6 +17,13 @@ Public NotInheritable Class ShellSession
     End Property
 
     Public Shared Sub Open()
+        ' As the README's start command does: Mono's VBCodeProvider, with which the templates, file
+        ' models and configurator formulas are compiled at run time, runs "vbnc", the stand-in in
+        ' stubs/vbnc when the PATH has none.
+        Dim vbnc As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "vbnc"))
+        If IO.Directory.Exists(vbnc) AndAlso Not Environment.GetEnvironmentVariable("PATH").Contains(vbnc) Then
+            Environment.SetEnvironmentVariable("PATH", vbnc & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        End If
         Dim token As TokenInfo = TestSession.Open(TestSession.AdminUser, TestSession.AdminPassword, TestSession.EnterpriseId,
                                                   SystemInformation.ComputerName, "Expertis.Engine.UI.Shell")
         ' Where Login (s_Token) and GetAndSetSetupInfo (s_LicenseInfo: no SaaS, no development) put them.
