@@ -46,22 +46,9 @@ Public Class frmAddInformacionCheque
         AddParam(cmd, "@p2", Me.txtFechaCheque.Value.Date)
         AddParam(cmd, "@p3", CDbl(Nz(Val(Me.txtImporte.Text), 0)))
         AdminData.Execute(cmd)
-        For Each IDCobro As Integer In IDCobros
-            Dim upd As System.Data.Common.DbCommand = AdminData.GetCommand()
-            upd.CommandText = "UPDATE tbCobro SET IDCheque = @id WHERE IDCobro = @cobro"
-            AddParam(upd, "@id", IDCheque)
-            AddParam(upd, "@cobro", IDCobro)
-            AdminData.Execute(upd)
-        Next
+        VincularCobros("IDCheque", IDCheque, IDCobros)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
-    End Sub
-
-    Private Shared Sub AddParam(ByVal cmd As System.Data.Common.DbCommand, ByVal name As String, ByVal value As Object)
-        Dim p As System.Data.Common.DbParameter = cmd.CreateParameter()
-        p.ParameterName = name
-        p.Value = value
-        cmd.Parameters.Add(p)
     End Sub
 
 End Class
