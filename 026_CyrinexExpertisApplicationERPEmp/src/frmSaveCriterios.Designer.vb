@@ -18,7 +18,7 @@ Partial Class frmSaveCriterios
 
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents Label As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents Label As Cyrinex.Expertis.Engine.UI.Label
     Friend WithEvents ComboBox As Cyrinex.Expertis.Engine.UI.ComboBox
     Friend WithEvents btnCancelar As Cyrinex.Expertis.Engine.UI.Button
     Friend WithEvents btnAceptar As Cyrinex.Expertis.Engine.UI.Button

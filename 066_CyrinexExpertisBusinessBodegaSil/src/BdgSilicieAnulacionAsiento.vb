@@ -67,7 +67,7 @@ Public Class BdgSilicieAnulacionAsiento
     <Task()> Public Shared Function GetCabeceraMensaje(ByVal data As DataCabecerasAsientos, ByVal services As ServiceProvider) As CabeceraMensajeType
         Dim objDatosEstablecimiento As New DatosEstablecimientoType
 
-        objDatosEstablecimiento.Caees = data.Caees
+        objDatosEstablecimiento.SYNOLOREs = data.Caees
         objDatosEstablecimiento.Nifes = data.Nifes
 
 
@@ -205,7 +205,7 @@ Public Class BdgSilicieAnulacionAsiento
 
                     ' These overwrite the NIFEs and SYNOLOREs set above with the typed header values.
                     rwControl("NIFEs") = objMensaje.Cabecera.DatosEstablecimiento.Nifes
-                    rwControl("SYNOLOREs") = objMensaje.Cabecera.DatosEstablecimiento.Caees
+                    rwControl("SYNOLOREs") = objMensaje.Cabecera.DatosEstablecimiento.SYNOLOREs
 
                     rwControl("EstadoCorrecto") = True
                     ' Optional presentation data is written only when present, so columns without

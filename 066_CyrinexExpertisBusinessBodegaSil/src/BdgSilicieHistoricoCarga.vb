@@ -62,7 +62,7 @@ End Sub
 
     ' Montamos select
     Dim SqlQuery As String = "SELECT IDAsiento, IDHistoricoCarga, "
-    Dim EsquemaBD As String = ProcessServer.ExecuteTask(Of Object, String)(AddressOf Comunes.GetEsquemaBD, Nothing, services)
+    Dim EsquemaBD As String = ProcessServer.ExecuteTask(Of Object, String)(AddressOf Business.General.Comunes.GetEsquemaBD, Nothing, services)
     ' Filtramos por el histórico de carga
     Dim fil As New Filter
     fil.Add(New NumberFilterItem("IDHistoricoCarga", FilterOperator.Equal, data("IDHistoricoCarga")))

@@ -14,10 +14,10 @@ Public Class Comunes
     ''' </summary>
     <Cyrinex.Expertis.Engine.BE.BusinessProcesses.TaskAttribute()> _
     Public Shared Sub RegistrarElementoProcesoLog(ByVal nElemento As String, ByVal services As Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
-        Dim oCreacion As New Lornezo.Business.General.CreateElement
+        Dim oCreacion As New Business.General.CreateElement
         oCreacion.NElement = nElemento
 
-        Dim oProceso As Lornezo.Business.General.LogProcess = services.GetService(Of Lornezo.Business.General.LogProcess)()
+        Dim oProceso As Business.General.LogProcess = services.GetService(Of Business.General.LogProcess)()
         ' ReDim to the current count keeps the old items and adds one slot. With 3 items the
         ' array gets 4 slots and the new one goes at index 3.
         ReDim Preserve oProceso.CreatedElements(oProceso.CreatedElements.Count())
@@ -25,8 +25,8 @@ Public Class Comunes
     End Sub
 
     <Cyrinex.Expertis.Engine.BE.BusinessProcesses.TaskAttribute()> _
-    Public Shared Sub RegistrarErrorProcesoLog(ByVal dataError As Lornezo.Business.General.ClassErrors, ByVal services As Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
-        Dim oProceso As Lornezo.Business.General.LogProcess = services.GetService(Of Lornezo.Business.General.LogProcess)()
+    Public Shared Sub RegistrarErrorProcesoLog(ByVal dataError As Business.General.ClassErrors, ByVal services As Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
+        Dim oProceso As Business.General.LogProcess = services.GetService(Of Business.General.LogProcess)()
 
         ' Same one-slot growth as for created elements; earlier errors are kept.
         ReDim Preserve oProceso.Errors(oProceso.Errors.Count())

@@ -23,6 +23,14 @@ Public Class FiltroCIGeneral
     Public Class DataGuardarFiltro
         Public idFiltro As Integer
         Public filtroInfo() As FiltroGeneralInfo
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal filtroInfo() As FiltroGeneralInfo, ByVal idFiltro As Integer)
+            Me.filtroInfo = filtroInfo
+            Me.idFiltro = idFiltro
+        End Sub
     End Class
 
     ''' <summary>Replaces the filter's general criteria by the given ones.</summary>

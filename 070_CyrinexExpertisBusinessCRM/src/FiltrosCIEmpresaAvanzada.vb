@@ -61,6 +61,14 @@ Partial Public Class FiltrosCIEmpresaAvanzada
     Public Class DataConstruirWhereAvanzada
         Public advInfo() As SuperAdvInfo
         Public entidad As String
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal advInfo() As SuperAdvInfo, ByVal entidad As String)
+            Me.advInfo = advInfo
+            Me.entidad = entidad
+        End Sub
     End Class
 
     <Serializable()> _

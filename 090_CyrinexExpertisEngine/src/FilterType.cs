@@ -58,7 +58,9 @@ namespace Cyrinex.Expertis.Engine
         // ... and the sales delivery notes' pending expenses (002) NullText for a text code.
         NullText = String,
         // ... and the sales statistics' (142) state and yes/no filters given as numbers (NoString).
-        NoString = Numeric
+        NoString = Numeric,
+        // ... and the SILICIE processes (066) List, InList and In for a list of entry ids (Guid).
+        List = Guid, InList = Guid, In = Guid
     }
     #endregion
 }

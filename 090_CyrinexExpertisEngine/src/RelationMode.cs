@@ -68,6 +68,9 @@ namespace Cyrinex.Expertis.Engine
         Default = NoRelation, OR = NoRelation,
         // The forecast screen by months (051 MntoPrevisionCTF): its lines tied to the header (MasterDetail) and
         // the month grid it fills by code from them (Indirect).
-        MasterDetail = ChildMode, Indirect = NoRelation
+        MasterDetail = ChildMode, Indirect = NoRelation,
+        // The SII screens' sending states grids (055 CIBienesInversion), linked to the invoice shown
+        // through IDFactura and requeried by hand.
+        OutOfDate = ChildMode
     }
 }

@@ -20,6 +20,8 @@ namespace Cyrinex.Expertis.Engine
         // ... and the treasury detail dialog (060 frmDetalle): every row of its grid after a save.
         // ... and the journal's analytic dialog (023 frmAnalitica): every row of its grid.
         OnlyRows = AllRecords,
-        RequeryDetailsOnly = AllRecords
+        RequeryDetailsOnly = AllRecords,
+        // ... and the SII parameters dialog (055 frmParametrosSII), which never requeries its records.
+        DontRequery = ActiveRecord
     }
 }

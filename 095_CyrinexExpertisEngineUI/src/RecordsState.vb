@@ -157,4 +157,7 @@ Public Enum RecordsState
     ' by another user (Locked: a state the screen bases here never enter, having no record locks).
     NoExisteNingunRegistro = Initialize
     Locked = PosibleLocked
+    ' The field notebook generation (008): no query run yet ([Nothing]), and its grids filled by a query (Attached).
+    [Nothing] = Initialize
+    Attached = Saved
 End Enum

@@ -403,6 +403,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ''' include it.
         ''' </summary>
         ConfiguracionURL = -1
+        ConfiguracionSistema = ConfiguracionURL
         TipoOrigen = 2
         REgimenFiscal = 3
         TipoDestino = 4

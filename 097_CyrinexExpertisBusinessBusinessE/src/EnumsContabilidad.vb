@@ -236,6 +236,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         [True] = 1
         ' The item queries' name for either (no filter).
         Indiferente = NoInicializado
+        NoDefinida = NoInicializado ' the SILICIE ledger's (010) filter left off
         SinEstablecer = NoInicializado ' the EDI delivery notes' (035) filter left off
         ' ... and the purchase offers query's (the yes/no filters left off).
         NoIndefinido = NoInicializado
@@ -254,6 +255,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' ... and the purchase statistics' (215: the group-company filter left off).
         NoDefined = NoInicializado
         Sin_Valor = NoInicializado
+        ' ... and the winery's wine cost queries' (120: the active filter left off).
+        SinValor = NoInicializado : NotSelected = NoInicializado
         ' ... and the sales statistics' (142: no filter).
         Null = NoInicializado : NotSet = NoInicializado
         ' ... and the customers' risk and block query's (115: no filter).

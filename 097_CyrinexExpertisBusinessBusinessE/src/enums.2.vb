@@ -458,6 +458,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         tpPorEntidad = prtEntidad
         tpPorEnumerado = prtEnumerado
         prtTipoHora = 8
+        ' ... and the SII parameters dialog's (055 frmParametrosSII): yes/no, a number, a long text.
+        prtSiNo = prtBoolean
+        prtNumero = prtDouble
+        prtMemo = Memo
     End Enum
 
     Public Enum enumrControlProduccion

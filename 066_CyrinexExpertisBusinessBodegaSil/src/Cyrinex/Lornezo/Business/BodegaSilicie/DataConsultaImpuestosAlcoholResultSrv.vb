@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Business.BodegaSilicie
-Imports Cyrinex.Lornezo.Business.BodegaSilicie.ImpuestosAlcoholConsulta
+Imports Cyrinex.Expertis.Business.BodegaSilicie.ImpuestosAlcoholConsulta
 
-Namespace Global.Cyrinex.Lornezo.Business.BodegaSilicie
+Namespace Global.Cyrinex.Expertis.Business.BodegaSilicie
     ''' <summary>
     ''' Marked serializable to cross layers; IESA2V1Ent must be serializable too.
     ''' </summary>

@@ -1,0 +1,5 @@
+-- 065 BodegaModelos: its entities (Expertis.Business.BodegaModelos).
+SELECT standin.seed_entity('BdgModeloTipoMovimiento', 'tbBdgModeloTipoMovimiento', 'Cyrinex.Expertis.Business.BodegaModelos.BdgModeloTipoMovimiento', 'Expertis.Business.BodegaModelos', 'DescModeloTipoMovimiento', '{IDModelo,IDModeloTipoMovimiento}', '{DescModeloTipoMovimiento,ClaseMovimiento}');
+SELECT standin.seed_entity('BdgDeclaracionLineaRegEntradasSalidasVino', 'tbBdgDeclaracionLineaRegEntradasSalidasVino', 'Cyrinex.Expertis.Business.BodegaModelos.BdgDeclaracionLineaRegEntradasSalidasVino', 'Expertis.Business.BodegaModelos', NULL, '{IDDeclaracionLineaRegEntradasSalidasVino}', '{IDModelo,IDModeloTipoMovimiento,ClaseMovimiento}');
+-- 077's ArticuloCaracteristica, under which the models' items keep their strength.
+SELECT standin.seed_entity('ArticuloCaracteristica', 'tbArticuloCaracteristica', 'Cyrinex.Expertis.Business.Negocio.ArticuloCaracteristica', 'Expertis.Business.Negocio', NULL, '{IDArticulo,IDCaracteristica}', '{Valor}');
