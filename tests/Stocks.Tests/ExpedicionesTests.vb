@@ -101,10 +101,13 @@
     End Sub
 
     <Test()> Public Sub UnConsumoDeDepositoSeAlbaranaConElTipoDeConsumo()
-        ' What Consumos runs on its ticked lines: the consumption note type (TALBCONSUM).
-        Dim datos As New DataPrcAlbaranar(New CrearAlbaranVentaInfo() {Info(991563, 991564, 4)}, String.Empty, Today, New Cyrinex.Expertis.Business.General.Parametro().TipoAlbaranDeConsumo(), enumTipoExpedicion.Consumo)
-        Dim log As AlbaranLogProcess = New DataEngine().RunProcess(GetType(PrcAlbaranarPedidosVenta), datos)
-        Assert.AreEqual(1, log.CreateData.CreatedElements.Length)
+        ' The deposit line ticked with 4 on Consumos: its action makes a note of the consumption type (TALBCONSUM).
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CONSUMOSDEP"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "FwiIdCliente").Text = "E156CLI"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Marcar(form, "IDLineaPedido", "991564", 4)
+        Dim textos As List(Of String) = Ayudas.Accion(form, "Generar Albarán de Consumo", Function(t As String) DialogResult.Yes)
+        Assert.IsFalse(textos.Contains("Existen actualizaciones pendientes."), String.Join(" | ", textos))
         Dim dtLin As DataTable = LineasAlbaran(991564)
         Assert.AreEqual(4.0, CDbl(dtLin.Rows(0)("QServida")))
         Assert.AreEqual("E156C", CStr(New AlbaranVentaCabecera().SelOnPrimaryKey(dtLin.Rows(0)("IDAlbaran")).Rows(0)("IDTipoAlbaran")))

@@ -168,3 +168,8 @@ CREATE VIEW "vFrmOfertaComercialDetalle" AS
     SELECT d.*, c."RevOferta", c."IDCliente"
       FROM "tbOfertaComercialDetalle" d
       JOIN "tbOfertaComercialCabecera" c ON c."IDOfertaComercial" = d."IDOfertaComercial";
+
+-- Whether a carriage term's freight, dispatch and other costs are invoiced: the note's invoice boxes follow them.
+ALTER TABLE "tbMaestroCondicionEnvio" ADD COLUMN IF NOT EXISTS "FacturaPortes" boolean DEFAULT false;
+ALTER TABLE "tbMaestroCondicionEnvio" ADD COLUMN IF NOT EXISTS "FacturaDespacho" boolean DEFAULT false;
+ALTER TABLE "tbMaestroCondicionEnvio" ADD COLUMN IF NOT EXISTS "FacturaOtros" boolean DEFAULT false;
