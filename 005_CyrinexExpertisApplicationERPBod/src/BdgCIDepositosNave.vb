@@ -40,9 +40,9 @@ Public Class BdgCIDepositosNave
     ''' grid to that tank.
     ''' </summary>
     Private Sub BdgCIDepositos_QueryExecuting(ByVal sender As Object, ByRef e As Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
-        e.Filter.Add("IDNave", FilterOperator.Equal, Me.cbxIDNave.Value, FilterType.Numeric)
-        e.Filter.Add("IDDeposito", FilterOperator.GreaterThanOrEqual, Me.cbxIDDepositoDesde.Value, FilterType.Numeric)
-        e.Filter.Add("IDDeposito", FilterOperator.LessThanOrEqual, Me.cbxIDDepositoHasta.Value, FilterType.Numeric)
+        e.Filter.Add("IDNave", FilterOperator.Equal, Me.cbxIDNave.Value, FilterType.String)
+        e.Filter.Add("IDDeposito", FilterOperator.GreaterThanOrEqual, Me.cbxIDDepositoDesde.Value, FilterType.String)
+        e.Filter.Add("IDDeposito", FilterOperator.LessThanOrEqual, Me.cbxIDDepositoHasta.Value, FilterType.String)
         e.Filter.Add("TipoDeposito", FilterOperator.Equal, Me.cbxTipoDeposito.Value, FilterType.String)
     End Sub
 

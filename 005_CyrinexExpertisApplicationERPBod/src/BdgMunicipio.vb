@@ -31,6 +31,8 @@ Public Class BdgMunicipio
 
     Private Sub jsGrid_FormattingColumns() Handles Grid.FormattingColumns
         With Me.Grid
+            ' The base screen binds the grid before this screen's layout gives it its columns.
+            If .Columns("RdtoT") Is Nothing Then Exit Sub
             ' New rows take the newest harvest's yields as their defaults.
             .Columns("RdtoT").DefaultValue = mdblRdtoT
             .Columns("RdtoB").DefaultValue = mdblRdtoB

@@ -23,7 +23,7 @@ Public Class BdgTipoOperacion
 
         'Add any initialization after the InitializeComponent() call
 
-        TipoMovimiento.DataSource = New EnumData(GetType(TipoMovimiento))
+        TipoMovimiento.DataSource = New EnumData(GetType(Cyrinex.Expertis.Business.Bodega.TipoMovimiento))
         ' One EnumData instance feeds both the origin and destination combos, so they list the
         ' same deposit types.
         Dim EnumTipoDeposito As New EnumData(GetType(TipoDeposito))
@@ -182,7 +182,7 @@ Public Class BdgTipoOperacion
     ''' Does nothing on a blank record, so the grid keeps whatever lock state it had before.
     ''' </summary>
     Private Sub BloquearDatos()
-        If Me.RecordsState <> Cyrinex.Expertis.Engine.UI.RecordsState.Blank Then
+        If Me.RecordsState <> Cyrinex.Expertis.Engine.UI.RecordsState.None Then
             ' The cost-split grid is editable only for movement types other than Compra, Varios
             ' and RecepcionProd. Nz treats an empty movement as Compra, so the grid stays locked
             ' until a movement is chosen.
@@ -202,7 +202,7 @@ Public Class BdgTipoOperacion
             InhValue = Janus.Windows.GridEX.InheritableBoolean.False
         End If
         ' Grid permissions are left unchanged while the form holds no record.
-        If Me.RecordsState <> Cyrinex.Expertis.Engine.UI.RecordsState.Blank Then
+        If Me.RecordsState <> Cyrinex.Expertis.Engine.UI.RecordsState.None Then
             jGrid.AllowAddNew = InhValue
             jGrid.AllowEdit = InhValue
             jGrid.AllowDelete = InhValue

@@ -19,7 +19,7 @@ Public Class BdgVariedad
     ''' layout.
     ''' </summary>
     Protected Overridable Sub LoadEnums()
-        EnumData.PopulateValueList(EnumerationsName:="BdgTipoVariedad", ColumnsCollection:=Me.Grid.Columns.Item("TipoVariedad"))
+        EnumData.PopulateValueList("BdgTipoVariedad", Me.Grid.Columns.Item("TipoVariedad"))
         Dim o As New Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgEspecie
         Dim dt As DataTable = o.Filter
         Dim c As Janus.Windows.GridEX.GridEXDropDown

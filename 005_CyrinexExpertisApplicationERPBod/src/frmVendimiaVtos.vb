@@ -11,7 +11,7 @@ Public Class frmVendimiaVtos
 
         ' Runs after InitializeComponent creates Grid1; fills the TipoVto column's choices from
         ' the BdgTipoVto enum.
-        EnumData.PopulateValueList(GetType(Lornezo.Business.Bodega.BdgTipoVto), Grid1.Columns("TipoVto"))
+        EnumData.PopulateValueList(GetType(Business.Bodega.BdgTipoVto), Grid1.Columns("TipoVto"))
 
     End Sub
 

@@ -273,7 +273,7 @@ Partial Public Class BdgCuadernoCampoEstatal
         End With
     End Sub
 
-    Private Sub GridAsesores_NotInList(ByVal sender As Object, ByVal e As NotInListEventArgs) Handles GridAsesores.NotInList
+    Private Sub GridAsesores_NotInList(ByVal sender As Object, ByVal e As NotInListEventArgs) Handles GridAsesores.AdvSearchNotInList
         ' Cancelling rejects the typed value instead of letting it be added to the list.
         e.Cancel = True
         ExpertisApp.GenerateMessage("El Operario no existe o no es Asesor.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -319,12 +319,12 @@ Partial Public Class BdgCuadernoCampoEstatal
                     ' The lookup is narrowed only once the row has a farm; without one it stays
                     ' unfiltered.
                     If (Length(.GetValue("IDFinca")) > 0) Then
-                        Dim blo As BdgFincaZonaEspecifica
+                        Dim blo As Business.BodegaCuadernoCampo.BdgFincaZonaEspecifica
                         Dim dt As DataTable
                         Dim f_ze As Filter
                         Dim s_ze As StringFilterItem
 
-                        blo = New BdgFincaZonaEspecifica
+                        blo = New Business.BodegaCuadernoCampo.BdgFincaZonaEspecifica
                         s_ze = New StringFilterItem("IDFinca", FilterOperator.Equal, .GetValue("IDFinca"))
                         dt = blo.Filter(s_ze)
 
@@ -341,12 +341,12 @@ Partial Public Class BdgCuadernoCampoEstatal
 
                 Case "CFinca"
                     If (Length(.GetValue("IDZonaEspecifica")) > 0) Then
-                        Dim blo As BdgFincaZonaEspecifica
+                        Dim blo As Business.BodegaCuadernoCampo.BdgFincaZonaEspecifica
                         Dim dt As DataTable
                         Dim f_ze As Filter
                         Dim s_ze As StringFilterItem
 
-                        blo = New BdgFincaZonaEspecifica
+                        blo = New Business.BodegaCuadernoCampo.BdgFincaZonaEspecifica
                         s_ze = New StringFilterItem("IDZonaEspecifica", FilterOperator.Equal, .GetValue("IDZonaEspecifica"))
                         dt = blo.Filter(s_ze)
 

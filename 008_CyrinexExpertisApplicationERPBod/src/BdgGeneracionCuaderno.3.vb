@@ -55,11 +55,11 @@ Partial Public Class BdgGeneracionCuaderno
         Me.cmbOperadorCentro.DataSource = New Engine.UI.EnumData("enumOperandos")
         ' The three register combos use the boolean enum and all start with the same value.
         Me.cbxTieneRegistroFitosanitario.DataSource = New Engine.UI.EnumData("enumBoolean")
-        Me.cbxTieneRegistroFitosanitario.Value = CType(2, enumBoolean)
+        Me.cbxTieneRegistroFitosanitario.Value = enumBoolean.NONE
         Me.cbxTieneROPO.DataSource = New Engine.UI.EnumData("enumBoolean")
-        Me.cbxTieneROPO.Value = CType(2, enumBoolean)
+        Me.cbxTieneROPO.Value = enumBoolean.NONE
         Me.cbxTieneROMA.DataSource = New Engine.UI.EnumData("enumBoolean")
-        Me.cbxTieneROMA.Value = CType(2, enumBoolean)
+        Me.cbxTieneROMA.Value = enumBoolean.NONE
     End Sub
 
     Protected Overridable Sub LoadConfigToolbar()

@@ -264,7 +264,7 @@ Partial Public Class BdgGeneracionCuaderno
         If Length(Me.txtNumeroIncripcionROPO.Text) > 0 Then
             fltFiltroCabecera.Add("NumeroIncripcionROPO", FilterOperator.Equal, Me.txtNumeroIncripcionROPO.Text, FilterType.String)
         End If
-        If Nz(Me.cbxTieneROPO.Value, enumBoolean.NONE) <> enumBoolean.NONE Then
+        If Me.CIPrimaryObject Is GridOperarios AndAlso Nz(Me.cbxTieneROPO.Value, enumBoolean.NONE) <> enumBoolean.NONE Then
             fltFiltroCabecera.Add("TieneROPO", Cyrinex.Expertis.Engine.FilterOperator.Equal, Me.cbxTieneROPO.Value, Cyrinex.Expertis.Engine.FilterType.Boolean)
         End If
         If Length(Me.txtNumeroIncripcionROMA.Text) > 0 Then

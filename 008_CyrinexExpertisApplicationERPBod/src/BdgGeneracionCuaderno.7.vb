@@ -220,7 +220,7 @@ Partial Public Class BdgGeneracionCuaderno
 
                         Call BindEditEvents(dtGrid)
 
-                        Call SetCIPrimaryObject(Me.GridFincasSigpac)
+                        Call SetCIPrimaryObject(Me.GridFincasSigpac, False)
 
                     Case "Operarios"
                         Dim oFiltroBV As New BdgFiltrosCIEmpresaAvanzada.DataSuperBusquedaAvanzada(Me.mstrWhereConsulta, Me.GridOperarios.ViewName)
@@ -231,7 +231,7 @@ Partial Public Class BdgGeneracionCuaderno
 
                         Call BindEditEvents(dtGrid)
 
-                        Call SetCIPrimaryObject(Me.GridOperarios)
+                        Call SetCIPrimaryObject(Me.GridOperarios, False)
 
                     Case "Centros"
                         Dim oFiltroBV As New BdgFiltrosCIEmpresaAvanzada.DataSuperBusquedaAvanzada(Me.mstrWhereConsulta, Me.GridCentros.ViewName)
@@ -242,7 +242,7 @@ Partial Public Class BdgGeneracionCuaderno
 
                         Call BindEditEvents(dtGrid)
 
-                        Call SetCIPrimaryObject(Me.GridCentros)
+                        Call SetCIPrimaryObject(Me.GridCentros, False)
 
                     Case "Materiales"
                         Dim oFiltroBV As New BdgFiltrosCIEmpresaAvanzada.DataSuperBusquedaAvanzada(Me.mstrWhereConsulta, Me.GridMateriales.ViewName)
@@ -253,7 +253,7 @@ Partial Public Class BdgGeneracionCuaderno
 
                         Call BindEditEvents(dtGrid)
 
-                        Call SetCIPrimaryObject(Me.GridMateriales)
+                        Call SetCIPrimaryObject(Me.GridMateriales, False)
 
                     Case "Analisis"
                         Dim oFiltroBV As New BdgFiltrosCIEmpresaAvanzada.DataSuperBusquedaAvanzada(Me.mstrWhereConsulta, Me.GridAnalisis.ViewName)
@@ -264,7 +264,7 @@ Partial Public Class BdgGeneracionCuaderno
 
                         Call BindEditEvents(dtGrid)
 
-                        Call SetCIPrimaryObject(Me.GridAnalisis)
+                        Call SetCIPrimaryObject(Me.GridAnalisis, False)
 
                     Case "Ventas"
                         Dim oFiltroBV As New BdgFiltrosCIEmpresaAvanzada.DataSuperBusquedaAvanzada(Me.mstrWhereConsulta, Me.GridVentas.ViewName)
@@ -275,7 +275,7 @@ Partial Public Class BdgGeneracionCuaderno
 
                         Call BindEditEvents(dtGrid)
 
-                        Call SetCIPrimaryObject(Me.GridVentas)
+                        Call SetCIPrimaryObject(Me.GridVentas, False)
 
                 End Select
 

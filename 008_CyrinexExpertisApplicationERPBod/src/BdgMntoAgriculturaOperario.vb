@@ -41,7 +41,7 @@ Public Class BdgMntoAgriculturaOperario
 
         ' Loaded with no filter, so the grid's plague dropdown offers every BdgGestionPlagas
         ' record.
-        Dim dtPlagas As DataTable = New BdgGestionPlagas().Filter(Nothing, Nothing, Nothing)
+        Dim dtPlagas As DataTable = New BdgGestionPlagas().Filter()
         CType(Grid.DropDowns("DropDownPlagas"), Janus.Windows.GridEX.GridEXDropDown).SetDataBinding(dtPlagas, String.Empty)
     End Sub
 #End Region

@@ -58,9 +58,9 @@ Partial Class BdgMntoProvinciaSigPac
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(791, 576)
         Me.EntityName = "BdgProvinciaSigPac"
-        Me.FindTextField = "IDBdgProvinciaSigPac"
+        Me.FindTextField = "IDProvinciaSigPac"
         Me.Name = "BdgMntoProvinciaSigPac"
-        Me.NavigationFields = "IDBdgProvinciaSigPac"
+        Me.NavigationFields = "IDProvinciaSigPac"
         Me.Text = "Mantenimiento de Provincias SigPac"
         CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()

@@ -25,7 +25,7 @@ Partial Public Class BdgCIDeclaraciones
 #Region " Carga de datos "
 
     Protected Overridable Sub LoadERPData()
-        Me.Grid.Columns("IDDeclaracionEstado").DropDown.SetDataBinding(New BdgDeclaracionEstado().Filter(Nothing, Nothing, Nothing), String.Empty)
+        Me.Grid.Columns("IDDeclaracionEstado").DropDown.SetDataBinding(New BdgDeclaracionEstado().Filter(), String.Empty)
     End Sub
 
     ''' <summary>

@@ -121,9 +121,9 @@ Public Class BdgMntoArticuloModelo
     Protected Overridable Sub CargarGridsDropDowns()
         Dim dt As DataTable
         ' The fertiliser drop-downs load every row, because Filter is called with no criteria.
-        dt = New BdgTipoAbono().Filter(Nothing, Nothing, Nothing)
+        dt = New BdgTipoAbono().Filter()
         Me.GridArticulos.DropDowns("DropDownTipoAbono").SetDataBinding(dt, String.Empty)
-        dt = New BdgTipoFertilizacion().Filter(Nothing, Nothing, Nothing)
+        dt = New BdgTipoFertilizacion().Filter()
         Me.GridArticulos.DropDowns("DropDownTipoFertilizacion").SetDataBinding(dt, String.Empty)
     End Sub
 #End Region

@@ -270,7 +270,7 @@ Partial Public Class BdgMntoDeclaracion
 
         Dim oVariedad As New BdgVariedad
         ' The table returned here is the data source for the variety drop-down.
-        dtVariedades = oVariedad.Filter(Nothing, Nothing, Nothing)
+        dtVariedades = oVariedad.Filter()
 
         With CType(Me.GridModeloRegEntradasSalidasVino.DropDowns("DropDownVariedad"), Janus.Windows.GridEX.GridEXDropDown)
             ' An empty data member binds the drop-down to the table itself.

@@ -223,12 +223,12 @@ Partial Public Class BdgSilicieAsientoDetalle
         If (dtAsientosDetalle IsNot Nothing) AndAlso (dtAsientosDetalle.Rows.Count > 0) Then
             ' The first detail row supplies the establishment SYNOLOR and model for the whole entry.
             ' If no row is found, mSYNOLOR and mIDModelo keep their previous values.
-            mSYNOLOR = dtAsientosDetalle.Rows(0).Item("CAEES")
+            mSYNOLOR = dtAsientosDetalle.Rows(0).Item("SYNOLOREs")
             mIDModelo = dtAsientosDetalle.Rows(0).Item("IDModelo")
             SetIDClasificacionModelo()
             MostrarAsiento(dtAsientosDetalle, True)
         Else
-            ExpertisApp.GenerateMessage("El Asiento '{0}' no existe.", , , idAsiento.ToString)
+            ExpertisApp.GenerateMessage("El Asiento '{0}' no existe.", MessageBoxButtons.OK, MessageBoxIcon.Information, idAsiento.ToString)
         End If
     End Sub
 
@@ -263,7 +263,7 @@ Partial Public Class BdgSilicieAsientoDetalle
             ' class is renamed.
             upd.EntityName = GetType(Business.BodegaSilicie.BdgSilicieAsiento).Name
             Dim BE As New DataEngine
-            BE.Update(upd)
+            BE.Update(upd, Nothing)
             HabilitarBotonesToolbar(False)
             ' Lets the host reload its list now that the entry is gone.
             RaiseEvent RefrescarFormulario()

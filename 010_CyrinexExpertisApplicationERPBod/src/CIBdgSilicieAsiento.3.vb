@@ -85,7 +85,7 @@ Partial Public Class CIBdgSilicieAsiento
                 ' In live mode any checked entry that is not 'Pendiente' blocks the whole
                 ' submission. Test mode skips this check, so non-pending rows may stay
                 ' checked.
-                Dim aryAsientos() As Guid = (From row As DataRow In tabla Where CType(row("Estado"), AsientoEstado) <> AsientoEstado.Pendiente Select CType(row("ID"), Guid)).ToArray
+                Dim aryAsientos() As Guid = (From row As DataRow In tabla Where CType(row("Estado"), EstadoAsientoSilicie) <> EstadoAsientoSilicie.Pendiente Select CType(row("ID"), Guid)).ToArray
 
                 If aryAsientos.Count > 0 Then
                     ExpertisApp.GenerateMessage("Debe seleccionar sólo asientos con estado 'Pendiente' para enviar.", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -106,7 +106,7 @@ Partial Public Class CIBdgSilicieAsiento
         ' Only 'Pendiente' rows are sent, whatever the mode. In test mode, checked rows in
         ' other states are silently dropped. If none are pending, nothing is sent and no
         ' message is shown.
-        aryAsientos = (From row As DataRow In tabla Where CType(row("Estado"), AsientoEstado) = AsientoEstado.Pendiente
+        aryAsientos = (From row As DataRow In tabla Where CType(row("Estado"), EstadoAsientoSilicie) = EstadoAsientoSilicie.Pendiente
                     Select CType(row("ID"), Guid)).ToArray
 
         If aryAsientos.Count > 0 Then

@@ -235,7 +235,7 @@ Partial Public Class CIBdgSilicieAsiento
                              HectolitrosExistencias = Registros.Sum(Function(x) CDbl(x.Item("HectolitrosExistencias")))
 
 
-            For Each Item In det
+            For Each Item As Object In det
                 ' Rows.Add is positional, so values must follow the column order declared above.
                 ' IDModeloTipoMovimiento lands in TipoMovimiento and DescModeloTipoMovimiento in
                 ' DescTipoMovimiento.
@@ -304,7 +304,7 @@ Partial Public Class CIBdgSilicieAsiento
                              HectolitrosExistencias = Registros.Sum(Function(x) CDbl(x.Item("HectolitrosExistencias")))
 
 
-            For Each Item In det
+            For Each Item As Object In det
                 ' Positional as well: GradoAlcoholico goes last to match its column, which was
                 ' declared after the four quantity columns.
                 Table.Rows.Add(Item.SYNOLOREs, Item.FechaMovimientoAgregado, Item.Epigrafe, Item.CodigoEpigrafe, Item.CodigoNC, Item.RefProducto, Item.ClaveProducto, Item.DescClaveProducto, Item.TipoMovimiento, Item.DescTipoMovimiento, Item.UnidadMedida, Item.Litros, Item.LitrosExistencias, Item.Hectolitros, Item.HectolitrosExistencias, Item.GradoAlcoholico)

@@ -143,7 +143,7 @@ Partial Public Class CIBdgSilicieAsiento
       Me.GridEstados.CancelData()
       Dim filter As New Filter()
       If Me.Grid.RecordCount > 0 AndAlso Grid.Value("IDAsiento") IsNot Nothing Then
-        filter.Add(New FilterItem("IDAsiento", , Me.Grid.GetValue("IDAsiento")))
+        filter.Add(New FilterItem("IDAsiento", FilterOperator.Equal, Me.Grid.GetValue("IDAsiento")))
         Me.GridEstados.ReQuery(filter)
         If (Me.GridEstados.RecordCount > 0) Then
           ' This selects the first state so that its error details are current.

@@ -83,7 +83,7 @@ Public Class ImpuestosAlmacenes
                                     dataGrabar = New GeneralSilicie.DataGrabarFichero(respuesta, SilicieServicios.ImpuestosAlmacenes, SilicieTipoOperacion.Suministro, True, registro)
                                     registro = GeneralSilicie.GrabarFichero(dataGrabar)
 
-                                    Dim resultado = aux.ConvertirRespuesta(respuesta, GetType(Lornezo.Business.BodegaSilicie.ImpuestosAlmacenesSuministro.IESM1V1SalType))
+                                    Dim resultado = aux.ConvertirRespuesta(respuesta, GetType(Expertis.Business.BodegaSilicie.ImpuestosAlmacenesSuministro.IESM1V1SalType))
 
                                     ' The entry ids are passed so the response can be applied
                                     ' to the entries that were sent.
@@ -173,21 +173,21 @@ Public Class ImpuestosAlmacenes
                     registro = GeneralSilicie.GrabarFichero(dataGrabar)
 
                     'Si hay más tramos, activamos el siguiente tramo
-                    If TypeOf respuesta.Item Is Lornezo.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1Sal Then
+                    If TypeOf respuesta.Item Is Expertis.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1Sal Then
                         ' Cleared first so that the loop ends unless this page reports more
                         ' records.
                         claveTramoAnterior = Nothing
                         ' Option Compare Text makes this comparison case-insensitive, so "s"
                         ' also counts as more records.
-                        If CType(respuesta.Item, Lornezo.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1Sal).Cuerpo.Paginacion.ExistenMasRegistros = "S" Then
-                            claveTramoAnterior = New Lornezo.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.CuerpoConsultaTyPeClavePaginacion()
+                        If CType(respuesta.Item, Expertis.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1Sal).Cuerpo.Paginacion.ExistenMasRegistros = "S" Then
+                            claveTramoAnterior = New Expertis.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.CuerpoConsultaTyPeClavePaginacion()
                             ' The next page is the current one plus one, so PaginaActual 3
                             ' requests page 4.
-                            claveTramoAnterior.Pagina = CType(respuesta.Item, Lornezo.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1Sal).Cuerpo.Paginacion.PaginaActual + 1
+                            claveTramoAnterior.Pagina = CType(respuesta.Item, Expertis.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1Sal).Cuerpo.Paginacion.PaginaActual + 1
                         End If
                     End If
 
-                    Dim resultado = aux.ConvertirRespuesta(respuesta, GetType(Lornezo.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1SalType))
+                    Dim resultado = aux.ConvertirRespuesta(respuesta, GetType(Expertis.Business.BodegaSilicie.ImpuestosAlmacenesConsulta.IESM2V1SalType))
 
                     Dim TratarRespuesta As New DataTratarRespuesta(idRegistro, registro, resultado.Item)
                     Dim resultadoTratarRespuesta = ExpertisApp.ExecuteTask(Of DataTratarRespuesta, DataConsultaResult)(AddressOf BdgSilicieConsultaImpuestosAlmacenes.TratarRespuestaConsultaImpuestosAlmacenes, TratarRespuesta)

@@ -11,8 +11,8 @@ Public Class ImpuestosHidrocarburos
    ''' log. Returns Nothing if there is no certificate or a block comes back empty, and in that
    ''' case any log built so far is dropped.
    ''' </summary>
-   Public Shared Function SuministroAsientoContable(ByVal datosEnvio As DataAsientoEnvio) As Lornezo.Business.General.LogProcess
-       Dim logProcess As New Lornezo.Business.General.LogProcess
+   Public Shared Function SuministroAsientoContable(ByVal datosEnvio As DataAsientoEnvio) As Expertis.Business.General.LogProcess
+       Dim logProcess As New Expertis.Business.General.LogProcess
        Dim numeroMaximo As Integer = GeneralSilicie.NumeroMaximoRegistros
        Dim numeroBloque As Integer
        Dim hayErrores As Boolean = False
@@ -77,8 +77,8 @@ Public Class ImpuestosHidrocarburos
 
                        If hayErrores Then
                            ' The failure is stored against this send and the entry's own ids.
-                           Dim dataGrabarError As New Lornezo.Business.BodegaSilicie.DataGrabarRespuestaErroneaEnvio(IdEnvio, itemAsiento.IdAsientos, mensajeError)
-                           ExpertisApp.ExecuteTask(Of DataGrabarRespuestaErroneaEnvio)(AddressOf Lornezo.Business.BodegaSilicie.BdgSilicieControlEnvioLinea.GrabarRespuestaErroneaEnvio, dataGrabarError)
+                           Dim dataGrabarError As New Expertis.Business.BodegaSilicie.DataGrabarRespuestaErroneaEnvio(IdEnvio, itemAsiento.IdAsientos, mensajeError)
+                           ExpertisApp.ExecuteTask(Of DataGrabarRespuestaErroneaEnvio)(AddressOf Expertis.Business.BodegaSilicie.BdgSilicieControlEnvioLinea.GrabarRespuestaErroneaEnvio, dataGrabarError)
                        End If
 
                        'Guardamos la respuesta
@@ -91,7 +91,7 @@ Public Class ImpuestosHidrocarburos
 
                            'Iniciamos el tratamiento de la respuesta
                            Dim dataGrabarFicheroResp As New DataTratarRespuesta(IdEnvio, nombreFichero, outputBase.Item, itemAsiento.IdAsientos)
-                           Dim logProcesoOK As Lornezo.Business.General.LogProcess = ExpertisApp.ExecuteTask(Of DataTratarRespuesta, Lornezo.Business.General.LogProcess)(AddressOf Lornezo.Business.BodegaSilicie.BdgSilicieSuministroImpuestosHidrocarburos.TratarRespuestaSuministroImpuestosHidrocarburos, dataGrabarFicheroResp)
+                           Dim logProcesoOK As Expertis.Business.General.LogProcess = ExpertisApp.ExecuteTask(Of DataTratarRespuesta, Expertis.Business.General.LogProcess)(AddressOf Expertis.Business.BodegaSilicie.BdgSilicieSuministroImpuestosHidrocarburos.TratarRespuestaSuministroImpuestosHidrocarburos, dataGrabarFicheroResp)
                            logProcess = GeneralSilicie.JoinLog(logProcess, logProcesoOK)
                        End If
                    End If
@@ -110,7 +110,7 @@ Public Class ImpuestosHidrocarburos
    ''' </summary>
    Public Shared Function ConsultaAsientoContable(ByVal data As DataConsultaAsientos) As DataConsultaResult
        Dim total As DataConsultaResult = Nothing
-       Dim totalLog As New Lornezo.Business.General.LogProcess()
+       Dim totalLog As New Expertis.Business.General.LogProcess()
        Dim totalDataset As DataTable = Nothing
 
        If data Is Nothing Then Return Nothing

@@ -220,7 +220,7 @@ Partial Public Class BdgSilicieAsientoDetalle
             objUpdateData.Data = CurrentData
             objUpdateData.EntityName = GetType(BdgSilicieAsiento).Name
             Dim objDataEngine As New DataEngine()
-            objDataEngine.Update(objUpdateData)
+            objDataEngine.Update(objUpdateData, Nothing)
 
             ' Returns the toolbar to browse state before listeners refresh the form.
             HabilitarBotonesToolbar(False)
@@ -253,11 +253,11 @@ Partial Public Class BdgSilicieAsientoDetalle
     Protected Overridable Sub InicializarDatos()
         Dim data As DataTable = New BdgSilicieAsiento().AddNewForm()
         ' CAEES must be set first, because the maximum on the next line is looked up per SYNOLOR.
-        data.Rows(0)("CAEES") = mSYNOLOR
+        data.Rows(0)("SYNOLOREs") = mSYNOLOR
         data.Rows(0)("IDModelo") = mIDModelo
         ' The next reference is the current maximum for this SYNOLOR plus one. For example, a maximum
         ' of 41 gives 42, and the next line formats it for storage.
-        data.Rows(0)("NumRefInterno") = 1 + ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf BdgSilicieAsiento.GetMaxNumReferenciaInterno, data.Rows(0)("CAEES"))
+        data.Rows(0)("NumRefInterno") = 1 + ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf BdgSilicieAsiento.GetMaxNumReferenciaInterno, data.Rows(0)("SYNOLOREs"))
         data.Rows(0)("NumRefInterno") = ExpertisApp.ExecuteTask(Of Integer, String)(AddressOf BdgSilicieAsiento.FormatoNumReferenciaInterno, data.Rows(0)("NumRefInterno"))
 
         ' Set before MostrarAsiento so header and tab logic see the new row. The CurrentData

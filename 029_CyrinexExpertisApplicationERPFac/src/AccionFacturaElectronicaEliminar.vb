@@ -217,7 +217,7 @@ Public Class AccionFacturaElectronicaEliminar
         filtroFD = New Filter
         filtroFD.Add("Entidad", FilterOperator.Equal, GetType(FacturaVentaCabecera).Name)
         filtroFD.Add("Campo1", FilterOperator.Equal, "IDFactura")
-        filtroFD.Add("Valor1", FilterOperator.Equal, idFactura)
+        filtroFD.Add("Valor1", FilterOperator.Equal, idFactura, FilterType.String)
         dtDoc = New DcmDocumentoEntidad().Filter(filtroFD, , )
         ' Only the first linked document master is deleted, even if several documents
         ' reference this invoice.

@@ -353,17 +353,17 @@ Public Class CIFactElect
                 ' Each step grows the array by one. With Length 2, ReDim Preserve (2) gives three
                 ' slots, and the new path goes into index 2.
                 ReDim Preserve LoadFicherosDirec.StrFiles(LoadFicherosDirec.StrFiles.Length)
-                LoadFicherosDirec.StrFiles(LoadFicherosDirec.StrFiles.Length - 1) = strDirecFic
+                LoadFicherosDirec.StrFiles(LoadFicherosDirec.StrFiles.Length - 1) = strDirecFic.Replace("/", "\")
             Next
 
             For Each strFic In ficDirec
                 ReDim Preserve LoadFicherosDirec.StrDirec(LoadFicherosDirec.StrDirec.Length)
-                LoadFicherosDirec.StrDirec(LoadFicherosDirec.StrDirec.Length - 1) = strFic
+                LoadFicherosDirec.StrDirec(LoadFicherosDirec.StrDirec.Length - 1) = strFic.Replace("/", "\")
             Next
 
             For Each strDirecSerie In serie
                 ReDim Preserve LoadFicherosDirec.StrSerie(LoadFicherosDirec.StrSerie.Length)
-                LoadFicherosDirec.StrSerie(LoadFicherosDirec.StrSerie.Length - 1) = strDirecSerie
+                LoadFicherosDirec.StrSerie(LoadFicherosDirec.StrSerie.Length - 1) = strDirecSerie.Replace("/", "\")
             Next
         Next
 

@@ -246,8 +246,8 @@ Public Class FacturacionElectronicaGeneral
 #End Region
 
     Public Shared Function GetSmtpServerInfo() As SmtpServerInfo
-        Return ExpertisApp.ExecuteTask(Of Correos.DataCorreos, SmtpServerInfo)(AddressOf Correos.LoadSmtpServerInfo, _
-                                                                               New Correos.DataCorreos("FacturaVentaCabecera", ExpertisApp.Token.UserID))
+        Return ExpertisApp.ExecuteTask(Of Business.General.Correos.DataCorreos, SmtpServerInfo)(AddressOf Business.General.Correos.LoadSmtpServerInfo, _
+                                                                               New Business.General.Correos.DataCorreos("FacturaVentaCabecera", ExpertisApp.Token.UserID))
     End Function
 
     Public Shared Function GetEmailConfig(ByVal configuracionSmtp As SmtpServerInfo, ByVal esFacturae As Boolean, ByVal campoFactura As String, ByVal razonSocial As String, ByVal campoEmail As String, ByVal datEmpresa As DataTable, ByVal facturaUnica As Boolean) As frmSendMail
@@ -355,7 +355,7 @@ Public Class FacturacionElectronicaGeneral
         ' Any error here is swallowed, so a failed document link never stops the caller.
         Try
             Dim DtbDocumentoEntidad As DataTable
-            DtbDocumentoEntidad = New DcmDocumentoEntidad().Filter(New FilterItem("Valor1", FilterOperator.Equal, IntIDFactura, FilterType.Numeric), Nothing, Nothing)
+            DtbDocumentoEntidad = New DcmDocumentoEntidad().Filter(New FilterItem("Valor1", FilterOperator.Equal, IntIDFactura, FilterType.String), Nothing, Nothing)
 
             Dim MaestroDocumento As New DcmMaestroDocumento
 
@@ -606,7 +606,7 @@ Public Class FacturacionElectronicaGeneral
 
         filterDocEntidad.Add("Entidad", FilterOperator.Equal, "FacturaVentaCabecera")
         filterDocEntidad.Add("Campo1", FilterOperator.Equal, "IDFactura")
-        filterDocEntidad.Add("Valor1", FilterOperator.Equal, IntIDFactura, FilterType.Numeric)
+        filterDocEntidad.Add("Valor1", FilterOperator.Equal, IntIDFactura, FilterType.String)
 
         dataDocumentoEntidad = New DcmDocumentoEntidad().Filter(filterDocEntidad, Nothing, Nothing)
         If (dataDocumentoEntidad.Rows.Count > 0) Then

@@ -95,9 +95,9 @@ Public Class MntoPrintFV
             If drFacturas.Length() <> dtCheck.Rows.Count Then
 
                 Dim Dlg As New FrmSelFactElec
-                ' Preset so that cancelling or keeping GenNinguno falls through the Select Case
-                ' below without doing anything. Only GenPdf and GenXML are handled.
-                Dlg.TipoPermiso = Business.BusinessEnum.enumPermisoFactElec.GenNinguno
+                ' Both formats are offered (Forzar): each checked row is filtered below by its
+                ' customer's permission; the dialog's TipoFichero is 0 for PDF, 1 for XML.
+                Dlg.TipoPermiso = Business.BusinessEnum.enumPermisoFactElec.Forzar
 
                 Dim drGen() As DataRow
                 Dim mensaje As String
@@ -118,9 +118,9 @@ Public Class MntoPrintFV
                     End If
 
 
-                    Select Case Dlg.TipoPermiso
+                    Select Case Dlg.TipoFichero
 
-                        Case Business.BusinessEnum.enumPermisoFactElec.GenPdf
+                        Case 0 ' PDF
 
                             filtroTipo = New Filter(FilterUnionOperator.Or)
                             filtroTipo.Add("FacturaElectronica", FilterOperator.Equal, enumFacturaElectronica.PDFFacturae)
@@ -158,7 +158,7 @@ Public Class MntoPrintFV
                                 ExpertisApp.GenerateMessage("No se pueden generar las facturas electrónicas en PDF. Ningún cliente de los registros seleccionados tiene permiso de Factura electrónica PDF.|Por favor, revise los datos.", MessageBoxButtons.OK, MessageBoxIcon.Warning, vbNewLine)
                             End If
 
-                        Case Business.BusinessEnum.enumPermisoFactElec.GenXML
+                        Case 1 ' XML
 
                             filtroTipo = New Filter(FilterUnionOperator.Or)
                             filtroTipo.Add("FacturaElectronica", FilterOperator.Equal, enumFacturaElectronica.XMLFacturae)
@@ -226,7 +226,7 @@ Public Class MntoPrintFV
 
                     fil.Add("Entidad", FilterOperator.Equal, "FacturaVentaCabecera")
                     fil.Add("Campo1", FilterOperator.Equal, "IDFactura")
-                    fil.Add("Valor1", FilterOperator.Equal, dr("IDFactura"))
+                    fil.Add("Valor1", FilterOperator.Equal, dr("IDFactura"), FilterType.String)
 
                     DcmDocEnt = New DcmDocumentoEntidad
                     'no añado Delete() porque sin el DcmEliminaFileEnc no se elimina el fichero

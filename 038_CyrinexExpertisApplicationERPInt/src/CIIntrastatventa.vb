@@ -79,13 +79,13 @@ Public Class CIIntrastatVenta
             If fwiNDeclaracion.NotInList Then
                 e.Cancel = True
                 fwiNDeclaracion.Focus()
-                ExpertisApp.GenerateMessage(CType(ExpertisApp.Resources.GetResource("FormBase.DropDownList.NotInList"), String), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ExpertisApp.GenerateMessage("Sólo se permiten datos de la lista.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
             If fwiAñoDeclaracion.NotInList Then
                 e.Cancel = True
                 fwiAñoDeclaracion.Focus()
-                ExpertisApp.GenerateMessage(CType(ExpertisApp.Resources.GetResource("FormBase.DropDownList.NotInList"), String), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ExpertisApp.GenerateMessage("Sólo se permiten datos de la lista.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
 
@@ -95,7 +95,7 @@ Public Class CIIntrastatVenta
                 ' to day 5.
                 If fwiFechaMayor.Value > fwiFechaMenor.Value Then
                     e.Cancel = True
-                    ExpertisApp.GenerateMessage(CType(ExpertisApp.Resources.GetResource("CIIntrastatventa.GenerateMessage1"), String), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    ExpertisApp.GenerateMessage("La Fecha Hasta no puede ser más pequeña que la Fecha Desde.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
             End If

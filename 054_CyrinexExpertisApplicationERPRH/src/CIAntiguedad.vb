@@ -13,6 +13,7 @@ Public Class CIAntiguedad
 
         'El Diseñador de Windows Forms requiere esta llamada.
         InitializeComponent()
+        InitFilterCriteria()
 
     End Sub
 

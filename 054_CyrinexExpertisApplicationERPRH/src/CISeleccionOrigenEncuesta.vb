@@ -55,6 +55,8 @@ Public Class CISeleccionOrigenEncuesta
             ElseIf ht.ContainsKey("Operario") Then
                 ConfigConsultaOperario()
             End If
+        Else
+            ConfigConsultaOperario()
         End If
 
     End Sub

@@ -698,7 +698,7 @@ Public Class CICobrosEmitidos
             pi = New ProcessStartInfo(Me.GridEstadosExpertis.GetValue("FicheroEnviado"))
             pi.WindowStyle = ProcessWindowStyle.Maximized
 
-            Process.Start(pi)
+            System.Diagnostics.Process.Start(pi)
 
         End If
 
@@ -714,7 +714,7 @@ Public Class CICobrosEmitidos
             pi = New ProcessStartInfo(Me.GridEstadosExpertis.GetValue("FicheroRecibido"))
             pi.WindowStyle = ProcessWindowStyle.Maximized
 
-            Process.Start(pi)
+            System.Diagnostics.Process.Start(pi)
 
         End If
 

@@ -131,7 +131,7 @@ Partial Public Class CIConsultasSII
     Protected Overridable Sub LoadListasCodigos()
         ' If the filter returns Nothing, every combo below stays unbound and only a message is
         ' shown.
-        mListaCodigos = BE.DataEngine.Filter(New SIIListaCodigosLinea, New Filter)
+        mListaCodigos = New BE.DataEngine().Filter("vSIICIListaCodigosLinea", New Filter)
         If (Not mListaCodigos Is Nothing) Then
 
             Dim DtPeriodo As DataTable

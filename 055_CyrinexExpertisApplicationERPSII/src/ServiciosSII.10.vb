@@ -36,7 +36,7 @@ Partial Public Class ServiciosSII
 
         'Controla las llamadas a realizar al servicio, cada vez que pidamos las siguientes
         'páginas hay que poner aquí la clave de paginación del último registro para reiniciarlo
-        Dim clavePaginacion As Lornezo.Business.SII.FacturasEmitidas.ClavePaginacionClienteType
+        Dim clavePaginacion As Cyrinex.Expertis.Business.SII.FacturasEmitidas.ClavePaginacionClienteType
 
         Dim objDataRet As DataConsultaFacturasEmitidasClienteResult = ExpertisApp.ExecuteTask(Of DataConsultaSII, DataConsultaFacturasEmitidasClienteResult)(AddressOf SIIControlEnvio.PrepararMensajeConsultaFactInformadasCliente, datEnv)
 
@@ -128,14 +128,14 @@ Partial Public Class ServiciosSII
                     Dim ResGrabarFichero2 As General.DataGrabarFicheroResult = General.GrabarFichero(New General.DataGrabarFichero(objInvoke, enumSIIServicios.SuministroFactEmitidas, enumSIITipoOperacion.ConsultaFactInformadas, True, ResGrabarFichero.RutaFicheroProcesado))
 
                     'Convertimos la respuesta devuelta por el Servicio a la Entidad de negocio
-                    Dim objRptaObjHacienda As Lornezo.Business.SII.FacturasEmitidas.RespuestaConsultaLRFactInformadasClienteType = objConvert.ConvertirRespuesta(objInvoke, GetType(FacturasEmitidas.RespuestaConsultaLRFactInformadasClienteType))
+                    Dim objRptaObjHacienda As Cyrinex.Expertis.Business.SII.FacturasEmitidas.RespuestaConsultaLRFactInformadasClienteType = objConvert.ConvertirRespuesta(objInvoke, GetType(FacturasEmitidas.RespuestaConsultaLRFactInformadasClienteType))
 
                     'si en la respuesta viene el indicador de paginación, nos quedamos con la clave de la última factura leída, según lo detallado en el documento 
                     'SII_Descripcion_ServicioWeb_v1.1bo.pdf", pág. 65
                     If (objInvoke.IndicadorPaginacion = FacturasEmitidas.IndicadorPaginacionType.S) Then
-                        Dim regRespuesta As Lornezo.Business.SII.FacturasEmitidas.RegistroRespuestaConsultaFactInformadasClienteType = objInvoke.RegistroRespuestaConsultaFactInformadasClienteType(objInvoke.RegistroRespuestaConsultaLRFacturasEmitidas.Length)
-                        clavePaginacion = New Lornezo.Business.SII.FacturasEmitidas.ClavePaginacionClienteType()
-                        clavePaginacion.IDEmisorFactura = New Lornezo.Business.SII.FacturasEmitidas.ClavePaginacionClienteTypeIDEmisorFactura()
+                        Dim regRespuesta As Cyrinex.Expertis.Business.SII.FacturasEmitidas.RegistroRespuestaConsultaFactInformadasClienteType = objInvoke.RegistroRespuestaConsultaFactInformadasClienteType(objInvoke.RegistroRespuestaConsultaLRFacturasEmitidas.Length)
+                        clavePaginacion = New Cyrinex.Expertis.Business.SII.FacturasEmitidas.ClavePaginacionClienteType()
+                        clavePaginacion.IDEmisorFactura = New Cyrinex.Expertis.Business.SII.FacturasEmitidas.ClavePaginacionClienteTypeIDEmisorFactura()
                         clavePaginacion.IDEmisorFactura.NIF = regRespuesta.IDFactura.IDEmisorFactura.NIF
                         clavePaginacion.NumSerieFacturaEmisor = regRespuesta.IDFactura.NumSerieFacturaEmisor
                         clavePaginacion.FechaExpedicionFacturaEmisor = regRespuesta.IDFactura.FechaExpedicionFacturaEmisor

@@ -137,7 +137,7 @@ Partial Public Class ServiciosSII
                     Dim RGFResultRespuesta As General.DataGrabarFicheroResult = General.GrabarFichero(rgfRespuesta)
 
                     'Convierto la respuesta.
-                    Dim Respuesta As RespuestaLRBajaFEmitidasType = ctr.ConvertirRespuesta(XMLRespuesta, GetType(RespuestaLRBajaFEmitidasType))
+                    Dim Respuesta As Cyrinex.Expertis.Business.SII.FacturasEmitidas.RespuestaLRBajaFEmitidasType = ctr.ConvertirRespuesta(XMLRespuesta, GetType(Cyrinex.Expertis.Business.SII.FacturasEmitidas.RespuestaLRBajaFEmitidasType))
 
                     Dim drTrataResultado As New Cyrinex.Expertis.Business.SII.DataTratarRespuestaBajaFEmitidas(IDControlEnvio, RGFResultRespuesta.RutaFicheroProcesado, Respuesta, RESULTADO.FrasExpertis)
                     Log = ExpertisApp.ExecuteTask(Of DataTratarRespuestaBajaFEmitidas, LogProcess)(AddressOf Cyrinex.Expertis.Business.SII.SIIControlEnvio.TratarMensajeBajasFacturasEmitidas, drTrataResultado)
@@ -306,7 +306,7 @@ Partial Public Class ServiciosSII
                     Dim RGFResultRespuesta As General.DataGrabarFicheroResult = General.GrabarFichero(rgfRespuesta)
 
                     'Convierto la respuesta.
-                    Dim Respuesta As RespuestaLRFRecibidasType = ctr.ConvertirRespuesta(XMLRespuesta, GetType(RespuestaLRFRecibidasType))
+                    Dim Respuesta As Cyrinex.Expertis.Business.SII.FacturasRecibidas.RespuestaLRFRecibidasType = ctr.ConvertirRespuesta(XMLRespuesta, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.RespuestaLRFRecibidasType))
 
                     'Tratamos resultados y los ponemos en el log.
                     Dim drTrataResultado As New Cyrinex.Expertis.Business.SII.DataTratarRespuestaSuministroFRecibidas(IDControlEnvio, RGFResultRespuesta.RutaFicheroProcesado, Respuesta, RESULTADO.FrasExpertis)

@@ -44,7 +44,7 @@ Partial Public Class ServiciosSII
         If Not _res Is Nothing AndAlso Not _res.Log Is Nothing Then log = JoinLog(log, _res.Log)
 
         If Not _res Is Nothing AndAlso Not _res.FrasRecibidas Is Nothing Then
-            Dim ClaveCtrl As IDFacturaRecibidaNombreBCType = Nothing
+            Dim ClaveCtrl As Cyrinex.Expertis.Business.SII.FacturasRecibidas.IDFacturaRecibidaNombreBCType = Nothing
 
             ' Each pass sends one page. stop_process is cleared at the start of every pass, so
             ' the loop repeats only while the previous response left a pagination key in
@@ -140,16 +140,16 @@ Partial Public Class ServiciosSII
                     ' after the last record returned, identified by its issuer, series number
                     ' and issue date. msgEnv is declared as Object, so these members are
                     ' resolved at run time.
-                    If msgEnv.IndicadorPaginacion = IndicadorPaginacionType.S Then
-                        Dim resnext As RegistroRespuestaConsultaRecibidasType = msgEnv.RegistroRespuestaConsultaLRFacturasRecibidas(msgEnv.RegistroRespuestaConsultaLRFacturasRecibidas.Length - 1)
-                        ClaveCtrl = New IDFacturaRecibidaNombreBCType
-                        ClaveCtrl.IDEmisorFactura = New IDFacturaRecibidaNombreBCTypeIDEmisorFactura
+                    If msgEnv.IndicadorPaginacion = Cyrinex.Expertis.Business.SII.FacturasRecibidas.IndicadorPaginacionType.S Then
+                        Dim resnext As Cyrinex.Expertis.Business.SII.FacturasRecibidas.RegistroRespuestaConsultaRecibidasType = msgEnv.RegistroRespuestaConsultaLRFacturasRecibidas(msgEnv.RegistroRespuestaConsultaLRFacturasRecibidas.Length - 1)
+                        ClaveCtrl = New Cyrinex.Expertis.Business.SII.FacturasRecibidas.IDFacturaRecibidaNombreBCType
+                        ClaveCtrl.IDEmisorFactura = New Cyrinex.Expertis.Business.SII.FacturasRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura
                         ClaveCtrl.IDEmisorFactura.Item = resnext.IDFactura.IDEmisorFactura.Item
                         ClaveCtrl.NumSerieFacturaEmisor = resnext.IDFactura.NumSerieFacturaEmisor
                         ClaveCtrl.FechaExpedicionFacturaEmisor = resnext.IDFactura.FechaExpedicionFacturaEmisor
                     End If
 
-                    Dim data As Object = dat_sii.ConvertirRespuesta(msgEnv, GetType(RespuestaConsultaLRFacturasRecibidasType))
+                    Dim data As Object = dat_sii.ConvertirRespuesta(msgEnv, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.RespuestaConsultaLRFacturasRecibidasType))
                     ' When a single ID is given, the response is only checked against that
                     ' record and nothing is added to dttAux. In that case the returned dt
                     ' stays Nothing.
@@ -277,7 +277,7 @@ Partial Public Class ServiciosSII
                                                                       True, resultWriteFile.RutaFicheroProcesado)
                     Dim resultWriteFileResponse As DataGrabarFicheroResult = GrabarFichero(datWriteFileResponse)
 
-                    Dim data As Object = dat_sii.ConvertirRespuesta(msgEnv, GetType(RespuestaLRBajaFRecibidasType))
+                    Dim data As Object = dat_sii.ConvertirRespuesta(msgEnv, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.RespuestaLRBajaFRecibidasType))
                     ' The invoices from the prepared message are passed along so each line of
                     ' the response can be matched back to its invoice.
                     Dim datTRespBaja As New DataTratarRespuestaBajaFRecibidas(ID_Ctrl, resultWriteFileResponse.RutaFicheroProcesado, _

@@ -49,7 +49,7 @@ Partial Public Class ServiciosSII
                 Dim resultGrabarfichero As General.DataGrabarFicheroResult
                 resultGrabarfichero = GrabarFichero(grabarFichDataContainer)
                 Dim idControlEnvio As Guid = Guid.NewGuid
-                Dim ControlEnvio As New SII.SIIControlEnvio
+                Dim ControlEnvio As New Cyrinex.Expertis.Business.SII.SIIControlEnvio
                 Dim tbControlNuevo As DataTable = ControlEnvio.AddNew
                 Dim rowControlEnvio As DataRow = tbControlNuevo.NewRow
                 rowControlEnvio("IDSIIControlEnvio") = idControlEnvio
@@ -139,7 +139,7 @@ Partial Public Class ServiciosSII
                 Dim resultGrabarfichero As General.DataGrabarFicheroResult
                 resultGrabarfichero = GrabarFichero(grabarFichDataContainer)
                 Dim idControlEnvio As Guid = Guid.NewGuid
-                Dim ControlEnvio As New SII.SIIControlEnvio
+                Dim ControlEnvio As New Cyrinex.Expertis.Business.SII.SIIControlEnvio
                 Dim tbControlNuevo As DataTable = ControlEnvio.AddNew
                 Dim rowControlEnvio As DataRow = tbControlNuevo.NewRow
                 rowControlEnvio("IDSIIControlEnvio") = idControlEnvio

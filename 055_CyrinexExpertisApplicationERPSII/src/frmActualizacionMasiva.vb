@@ -24,7 +24,7 @@ Public Class frmActualizacionMasiva
         ' the dialog opens but Aceptar can never save.
         If Not mListaCodigos Is Nothing Then
 
-            Dim IDLista As String = If(Compra, ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String)(AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.RegFacturasRecibidas.RegimenEspecial), ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String)(AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.RegFacturasEmitidas.RegimenEspecial))
+            Dim IDLista As String = If(Compra, ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String)(AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.RegFacturasRecibidas), ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String)(AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.RegFacturasEmitidas))
 
             ' CopyToDataTable throws when no row matches. Under Option Compare Text the IDLista
             ' comparison ignores case. All three special-regime combos share this one table.
@@ -170,7 +170,7 @@ Public Class frmActualizacionMasiva
                     Dim fLstCuponCond As New Filter
                     fLstCuponCond.Add("IDClaveTipoFactura", FilterOperator.Equal, SII_ETIQ_General.CLAVE_FACTURA_CUPON_R1, FilterType.String)
                     fLstCuponCond.Add("IDClaveTipoFactura", FilterOperator.Equal, SII_ETIQ_General.CLAVE_FACTURA_CUPON_R5, FilterType.String)
-                    fLstCuponCond.Add("IDClaveTipoFactura", FilterOperator.Equal, FacturasEmitidas.ClaveTipoFacturaType.Cupón_Restrictiva, FilterType.String)
+                    fLstCuponCond.Add("IDClaveTipoFactura", FilterOperator.Equal, SII_ETIQ_General.CLAVE_FACTURA_CUPON_F4, FilterType.String)
                     fLstCupon.Add(fLstCuponCond)
                     Dim drFilTmp As DataRow() = mdtMarcados.Select(fLstCupon.Compose(New AdoFilterComposer()))
                     If drFilTmp.Length > 0 Then

@@ -69,7 +69,7 @@ Public Class frmParametrosSII
     End Sub
     Protected Overridable Sub LoadGridGrupos()
         Dim dt As DataTable
-        dt = New General.ParametroGrupo().Filter("IdGrupoParametro, DescGrupoParametro")
+        dt = New Cyrinex.Expertis.Business.General.ParametroGrupo().Filter("IdGrupoParametro, DescGrupoParametro")
         Me.GridParametros.Columns("IdGrupoParametro").DropDown.SetDataBinding(dt, String.Empty)
     End Sub
 
@@ -78,7 +78,7 @@ Public Class frmParametrosSII
     ''' </summary>
     Protected Overridable Sub LoadGridEntidades()
 
-        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf General.DatosSistema.GetEntitys, Nothing)
+        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf Cyrinex.Expertis.Business.General.DatosSistema.GetEntitys, Nothing)
 
         Dim dd As New GridEXDropDown
         dd.SetDataBinding(dt, "")
@@ -101,7 +101,7 @@ Public Class frmParametrosSII
 
     Protected Overridable Sub LoadGridEnumerados()
 
-        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf General.DatosSistema.GetEnumerados, Nothing)
+        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf Cyrinex.Expertis.Business.General.DatosSistema.GetEnumerados, Nothing)
 
         Dim dd As New GridEXDropDown
         dd.SetDataBinding(dt, "")
@@ -126,7 +126,7 @@ Public Class frmParametrosSII
     ''' is selected.
     ''' </summary>
     Private Sub CargarGridCamposEntidad(ByVal idEntidad As String)
-        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf General.Parametro.ObtenerCamposEntidad, idEntidad)
+        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf Cyrinex.Expertis.Business.General.Parametro.ObtenerCamposEntidad, idEntidad)
         Me.GridParametros.Columns("CampoEntidad").DropDown.SetDataBinding(dt, String.Empty)
     End Sub
     Private Sub CargarGridMiembrosEnumerado(ByVal Enumerado As String)

@@ -256,7 +256,7 @@ Namespace Global.Cyrinex.Expertis.Business.BodegaCuadernoCampo
                 existentes = LineasCuaderno(bo, data.IDCuaderno, Nothing)
             End If
             Dim nuevas As DataTable = bo.AddNew()
-            For Each codigo As String In codigos
+            For Each codigo As String In codigos.Distinct()
                 If existentes.Select(campo & " = '" & codigo.Replace("'", "''") & "'").Length > 0 Then Continue For
                 Dim dr As DataRow = nuevas.NewRow
                 Dim dtMaestro As DataTable = maestro.SelOnPrimaryKey(codigo)

@@ -6,4 +6,6 @@ Public Enum enumBdgClaseMovimiento
     Entrada = 0
     Salida = 1
     AmbosMovimientos = 2
+    ' A line entered by hand starts with no class: its movement type gives it one, else validation asks for it.
+    cmFinMasivo = -1
 End Enum

@@ -331,6 +331,7 @@ Public Class BdgSilicieAnulacionAsiento
                         dRow("MotivoAnulacion") = asiento.DatosIdentificativosAsiento.MotivoAnulacion
                         dRow("NumAsientoPrevio") = asiento.DatosIdentificativosAsiento.NumAsientoPrevio
                         dRow("NumReferenciaInterno") = asiento.DatosIdentificativosAsiento.NumReferenciaInterno
+                        dtControlEnvioLinea.Rows.Add(dRow)
                         ProcessServer.ExecuteTask(Of String)(AddressOf Comunes.RegistrarElementoProcesoLog, asiento.DatosIdentificativosAsiento.NumReferenciaInterno, services)
 
                         ' IDElement keeps the reference number that was just registered as

@@ -37,7 +37,7 @@ Public Class BdgSilicieSuministroImpuestosTabaco
         Dim bDuplicados As Boolean = ProcessServer.ExecuteTask(Of DataTable, Boolean)(AddressOf Comunes.ComprobarAsientosDuplicados, dataAsientos, services)
 
         ' One duplicate sends nothing at all, not even the unaffected groups.
-        If bDuplicados Then Return Nothing
+        If Not bDuplicados Then Return Nothing
 
         Dim dataCabeceras() As DataCabecerasAsientos
         dataCabeceras = ProcessServer.ExecuteTask(Of DataTable, DataCabecerasAsientos())(AddressOf Comunes.GetCabecerasEnvio, dataAsientos, services)

@@ -12,4 +12,13 @@ Public Enum enumBdgTipoDocumento
     bdgtpdoEntradaUva = 5
     bdgtpdoOperacionTransf = 6
     bdgtpdoMovimiento = 7
+    ' The names 009's declaration screens use.
+    Ninguno = 0
+    DAA = 1
+    Albaran = 2
+    AlbaranCompra = 3
+    EntradaVino = 4
+    EntradaUva = 5
+    Operacion = 6
+    CargaDescarga = 7
 End Enum

@@ -10,6 +10,9 @@ Public Enum BdgCodigoTipoDestino As Int32
     DestinatarioExento = 5
     Exportacion = 6
     DestinoDesconocido = 8
+    ' The names the receipt certificate screen (025) uses.
+    Almacén_fiscal = DepositoFiscal
+    Expedidor_registrado = DestinatarioRegistrado
 End Enum
 
 ''' <summary>
@@ -55,6 +58,10 @@ Public Enum enumEMCSEstadoSolicitud As Int32
     ''' Procesado del de Expertis
     ''' </summary>
     Cerrado = 5
+
+    ' The names the EMCS services (025) give the list request's entry: just made, and its call failed.
+    EMCS_EstadoSolicitud_Inicial = SinGestion
+    EMCS_EstadoSolicitud_Error = 6
 End Enum
 
 ''' <summary>
@@ -147,6 +154,26 @@ Public Enum enumEMCSGrabarAduanetTipoFichero As Int32
     ''' </summary>
     RecogidaCambioLugarEntregaDAAIntra = 18
 
+    ' The names GetNombreFichero gives the same files.
+    PartesLineasExpedientesLM = PeticionLista
+    AlbaranCertificacionRecepcion = RecogidaCertifRecepcionInterno
+    AlbaranCertificacionRecepcionINTRA = RecogidaCertifRecepcionIntra
+    DAAInternoCabeceraLinea = RecogidaDAAInterno
+    DAAIntracomunitarioCabeceraLinea = RecogidaDAAIntra
+    CertificadoRecepcion = CertifRecepcionInterno
+    CertificadoRecepcionIntracomunitario = CertifRecepcionIntra
+    CancelacionDAA = RecogidaCancelDAAInterno
+    CancelacionDAAIntracomunitario = RecogidaCancelDAAIntra
+    DAAInternoCambioDestino = DAAInterno
+    DAAIntracomunitarioLineasExpedientesLM = DAAIntra
+    CancelacionDAAInterno = CancelDAAInterno
+    CancelacionDAAIntracomunitarioLineasExpedientesLM = CancelDAAIntra
+    PerdidasExcesosIntracomunitarioLineasExpedientesLM = PerdidasExcesosIntra
+    CambioDestinoDAAIntracomunitarioLineasExpedientesLM = CambioDestinoDAAIntra
+    DAAInternoCertificacionRecepcion = RecogidaCambioDestinoDAAInterno
+    DAAIntracomunitarioCertificacionRecepcion = RecogidaCambioDestinatarioDAAIntra
+    DAAIntracomunitarioCertificacionRecepcionLineasExpedientesLM = RecogidaCambioLugarEntregaDAAIntra
+
 End Enum
 
 ''' <summary>
@@ -198,4 +225,6 @@ Public Enum enumEMCSTipoMensajeBandejaEntrada As Integer
     RecogidaCambioDestinoDAAInterno = 8
     RecogidaCambioDestinatarioDAAIntracomunitario = 9
     RecogidaCambioLugarEntregaDAAIntracomunitario = 10
+    ' The list of pending messages (IE704 request), as the EMCS services (025) name it.
+    EMCSBandejaEntrada_Tipos_IE704 = PeticionLista
 End Enum

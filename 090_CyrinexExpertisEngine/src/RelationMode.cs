@@ -17,6 +17,8 @@ namespace Cyrinex.Expertis.Engine
         AccessDetails = NoRelation, Includes = NoRelation,
         // The item screens' grids linked to the record in the header.
         // The journal screens' (023) cost-centre lines of an entry line and the entries of a deletion.
+        // The vineyard analyses' months grid (007 BdgAnalisis), whose table the screen fills by code.
+        OnePrimaryToManySecondary = NoRelation,
         Horizontal = ChildMode, Hierarchic = ChildMode,
         Cabecera = ChildMode,
         // The stock queries' result grids (CIMnto), filled by their own query, not on load.
@@ -71,6 +73,8 @@ namespace Cyrinex.Expertis.Engine
         MasterDetail = ChildMode, Indirect = NoRelation,
         // The SII screens' sending states grids (055 CIBienesInversion), linked to the invoice shown
         // through IDFactura and requeried by hand.
-        OutOfDate = ChildMode
+        OutOfDate = ChildMode,
+        // ... and 025 EMCS's DAA link dialog OneRowOneRecord for a grid bound on its own.
+        OneRowOneRecord = NoRelation
     }
 }

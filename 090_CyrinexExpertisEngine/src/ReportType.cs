@@ -22,6 +22,9 @@ namespace Cyrinex.Expertis.Engine
         ReportAnyData = SelectionCriteria, CrystalReport = SelectionCriteria,
         TemporaryFiles = AssistantTable, AuxiliarTable = AssistantTable, TableReport = AssistantTable, ReportSelectedRows = AssistantTable,
         ReportFrame = FilterLess,
-        ReportBuilder = Custom
+        ReportBuilder = Custom,
+        // 029's electronic invoices: a report given its rows through an auxiliary table (the
+        // program's own reports and the Word templates).
+        ReportExpertis = AssistantTable, WordReport = AssistantTable
 	}
 }

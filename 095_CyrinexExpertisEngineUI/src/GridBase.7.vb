@@ -122,6 +122,9 @@ Partial Public Class GridBase
     ''' </summary>
     Private Sub CreateSelectorColumn()
         If UseCheck AndAlso Not RootTable Is Nothing Then
+            ' A layout saved with the check columns carries them already: they are made anew.
+            If RootTable.Columns.Contains("Expertis.Check") Then RootTable.Columns.Remove("Expertis.Check")
+            If RootTable.Columns.Contains("Expertis.CheckValue") Then RootTable.Columns.Remove("Expertis.CheckValue")
             Dim selCol As GridEXColumn = RootTable.Columns.Add("Expertis.Check")
             selCol.Position = 0
             selCol.Width = 22

@@ -65,6 +65,8 @@ Public Enum RecordsState
     New_ = [New]
     NewModified = [New]
     [ReadOnly] = 7
+    ' 025 EMCS's DAA screen: a record being edited, whose type it leaves as it is.
+    VALRecord = Modified
     ' ... and the electronic invoices' list (036), kept in edit so its rows' files and addresses can be changed (EditMode).
     EditMode = Modified
     ' ... and the maintenance screens (041): no record (NoData), a record shown to be edited (Edition,
@@ -160,4 +162,16 @@ Public Enum RecordsState
     ' The field notebook generation (008): no query run yet ([Nothing]), and its grids filled by a query (Attached).
     [Nothing] = Initialize
     Attached = Saved
+    ' The vineyard works and analyses (007): no report (NoCurrentRecord), a saved report shown (Existing), the
+    ' deposit analyses' rows imported and emptied (Processed) and a query's result filled by the screen (AsQuery).
+    NoCurrentRecord = Initialize
+    Existing = Saved
+    Processed = Saved
+    AsQuery = Saved
+    ' The electronic invoices (029): a screen whose rows are to be read again, with no pending change
+    ' (Invalid), and the invoices' list kept in edit so its rows' files can be changed (DirtyChild).
+    Invalid = Initialize
+    DirtyChild = Modified
+    ' The deposits by building (005): the query's rows are saved ones (OldItem).
+    OldItem = Saved
 End Enum

@@ -8,6 +8,7 @@ Public Enum ReportExportFormatType
     HTML40 = 7
     NoFormat = 0
     PDF = 5
+    PortableDocumentFormat = PDF ' 029's electronic invoices' name for PDF
     RTF = 2
     WordForWindows = 3
     ExcelRecord = 8

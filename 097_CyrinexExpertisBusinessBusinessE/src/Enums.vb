@@ -301,6 +301,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The projects screen's (044) copy of a certification for the client or for production.
         ttcliente = Cliente
         ttProduccion = Produccion
+        ' The projects screen's (044) certification done (client and production) when no tab chooses one.
+        Realizada = ClienteProduccion
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -437,6 +439,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         CodigoNomenclaturaCombinada = 202
         UnidadTransporteIntracomunitario = 350
         CodigosSYNOLORExpedidor = 400
+        CodigoEnfermedad = 500
     End Enum
 End Namespace
 
@@ -916,6 +919,31 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Importe_Nivel = tltTrabajoConcepto
         Acumulador = tltTrabajoConcepto
         BajarPrevisionesADirectivo = tltTrabajoConcepto
+        ' The projects screens' (044) names: a work line (plain, traditional, a free cell, a contract),
+        ' a chapter or sub-chapter, a percentage line, a component, mixed or know-how line (a concept
+        ' below its parent); text, subtotal, delivery-note, untranslated and totals lines are kinds of
+        ' their own.
+        Trabajo = tltTrabajo
+        Trabajos = tltTrabajo
+        TrabajoNormal = tltTrabajo
+        LineaTrabajo = tltTrabajo
+        Normal = tltTrabajo
+        Tradicional = tltTrabajo
+        TipoTrabajo = tltTrabajo
+        CeldaLibre = tltTrabajo
+        Contrato = tltTrabajo
+        Covenio = tltTrabajo
+        Capitulo = tltCapitulo
+        Subcapitulo = tltCapitulo
+        TrabajoPorcentaje = tltPorcentajeConcepto
+        Componente = tltTrabajoConcepto
+        Mixto = tltTrabajoConcepto
+        know_how = tltTrabajoConcepto
+        Texto = 5
+        Subtotal = 6
+        Albarán = 7
+        SinTraducir = 8
+        ttTotalesTrabajo = 9
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1255,6 +1283,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     Public Enum enumTipoRetencion
         troSobreBI
         troSobreTotal
+        ' The projects screen's (044) retention on every supplier line: over the taxable base.
+        ProTodos = troSobreBI
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1993,6 +2023,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The projects screen's (044) closed project.
         ocEstadoCerrado = ocTerminado
         ocEstadoCerrada = ocTerminado
+        ' The projects screens' (044) inactive project or task: no state of these is inactive (a project
+        ' takes hours from its first state on), so the value lies below them all.
+        Inactivo = -1
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2262,6 +2295,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omEstadoNoConsumido = omPendiente
         omEstadoConsumido = omServido
         omEstadoEnProceso = omParcServido
+        ' The projects screen's (044) material line not yet committed (pending).
+        Sincomprometer = omPendiente
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2285,6 +2320,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' Material billed as it is shipped (also a consignment once its job is accepted).
         omExpedible = omPorExpedicion
         Consignacion_Trabajo_Aceptado = omPorExpedicion
+        ' The projects screen's (044) material billed by milestones (due dates).
+        HitosdeFacturacion = omPorVencimientos
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2434,6 +2471,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Finalizada = otTerminado
         otEstadoCerrado = otTerminado
         ocEstadoCerrado = otTerminado
+        ' The projects screens' (044) inactive work (no state of a work is: the value lies below them
+        ' all), a definitive one and one in processing (finished: its analytics read-only).
+        Inactivo = -1
+        otDefinitivo = otTerminado
+        otEstadoEnTramitacion = otTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2477,6 +2519,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         porConcepto = otfPorConceptos
         FacturaPorconceptos = otfPorConceptos
         HitosdeFacturacion = otfPorVencimientos
+        ' The projects screen's (044) closed-price work (billed by its due dates), a work budgeted by its
+        ' concepts, and one billed through certifications (a construction company's work units).
+        Precio_cerrado = otfPorVencimientos
+        Presupuestable = otfPorConceptos
+        E7_Certificacion = otfPorUdsObra
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

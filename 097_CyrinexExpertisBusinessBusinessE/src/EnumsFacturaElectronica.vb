@@ -15,6 +15,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         OnlyPDF = PermisoPDF
         OnlyXML = PermisoFacturae
         PDFandXML = PermisoAmbos
+        ' ... and 029's checks of the invoices to generate: no file (NoAcepta), the PDF (NoEmail), the
+        ' Facturae XML (SoloEmail), either (Forzar, also what the dialog offers for several invoices).
+        NoAcepta = PermisoNinguno
+        NoEmail = PermisoPDF
+        SoloEmail = PermisoFacturae
+        Forzar = PermisoAmbos
     End Enum
 
 End Namespace

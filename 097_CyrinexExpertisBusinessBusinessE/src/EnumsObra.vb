@@ -13,6 +13,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cFijo = 2
         ProyectoHijoE2 = cFijo
         Contador = 4
+        ' The projects screen's (044) copies: a control project, a billing one, a model (prototype).
+        Control = cConstructora
+        ParaControl = cConstructora
+        FacturacionEmitida = cFijo
+        FacturacionExterna = cFijo
+        ObraPrototipo = Contador
     End Enum
 
     ''' <summary>
@@ -23,6 +29,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enCertPendiente = 0
         enCertAceptada = 1
         Abierta = enCertPendiente ' the projects screen's (044) open certification
+        Anulada = enCertAceptada ' the projects screen's (044) certification closed to changes
     End Enum
 
     ''' <summary>

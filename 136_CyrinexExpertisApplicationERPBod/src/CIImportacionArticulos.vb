@@ -147,7 +147,7 @@ Public Class CIImportacionArticulos
 
     Private Sub cmbExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExcel.Click
         Dim Ruta As String
-        Ruta = (New Lornezo.Business.General.Parametro).RutaImportacionFicheros
+        Ruta = (New Business.General.Parametro).RutaImportacionFicheros
         ' If no import folder is configured, the dialog opens in the application path. The folder
         ' is created first so the dialog can start there.
         If Length(Ruta) = 0 Then Ruta = ExpertisApp.Path

@@ -407,7 +407,7 @@ Calcular:
     Private Sub ActualizarSituarCampo()
         Dim info As String = ""
         Dim validadorAux As Galvelor.ETramit.IIdFormul = Nothing
-        Dim row As BradeTo.D2.DataSetsCDRom.DSTClavesImplicadas.CAMPOSRow
+        Dim row As DSTClavesImplicadas.CAMPOSRow
         Dim campoFormul As String
         Dim campoForm As String
 

@@ -22,7 +22,7 @@ Partial Class usrDepuracion
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.splitContenidor = New System.Windows.Forms.SplitContainer()
-        Me.netTramitVisor = New Adhoc.ETramit.NetTramitNet.NetTramitNet()
+        Me.netTramitVisor = New Galvelor.ETramit.NetTramitNet.NetTramitNet()
         Me.resultadoTestConjuntos = New BradeTo.D2.Depuracion.Controles.usrResultadoTestConjuntos()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -58,7 +58,7 @@ Partial Class usrDepuracion
         'netTramitVisor
         '
         Me.netTramitVisor.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.netTramitVisor.EspacioSeparacionTexto = Adhoc.ETramit.NetTramitNet.NetTramitNet.eEspacioSeparacionTexto.FITAVINIL
+        Me.netTramitVisor.EspacioSeparacionTexto = Galvelor.ETramit.NetTramitNet.NetTramitNet.eEspacioSeparacionTexto.FITAVINIL
         Me.netTramitVisor.Formulario = Nothing
         Me.netTramitVisor.Location = New System.Drawing.Point(0, 0)
         Me.netTramitVisor.MarcarCamposVacios = False
@@ -138,7 +138,7 @@ Partial Class usrDepuracion
     Friend WithEvents resultadoTestConjuntos As BradeTo.D2.Depuracion.Controles.usrResultadoTestConjuntos
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents btnMinimitzarDepuracio As System.Windows.Forms.Button
-    Friend WithEvents netTramitVisor As Adhoc.ETramit.NetTramitNet.NetTramitNet
+    Friend WithEvents netTramitVisor As Galvelor.ETramit.NetTramitNet.NetTramitNet
     Friend WithEvents Label1 As System.Windows.Forms.Label
 
 End Class

@@ -1,9 +1,9 @@
-Imports Adhoc.ETramit.NetTramitNet
-Imports Adhoc.ETramit.NetTramitNet.NetTramitNet
+Imports Galvelor.ETramit.NetTramitNet
+Imports Galvelor.ETramit.NetTramitNet.NetTramitNet
 Imports BradeTo.D2.Depuracion.Formularios.GestorVisualizacion
-Imports Adhoc.ETramit.AdhForm
+Imports Galvelor.ETramit.AdhForm
 Imports BradeTo.D2.Depuracion.Interfaz
-Imports Adhoc.eTramit.Visor.Negocio
+Imports Galvelor.eTramit.Visor.Negocio
 
 Public Class usrDepuracion
 
@@ -288,7 +288,7 @@ Public Class usrDepuracion
 		' coherence callbacks; only the final Else branch notifies them.
 		If codigoCampo = "C1040" OrElse codigoCampo = "C1060" Then
 			If valor <> "" Then
-				If Adhoc.EDN.Utiles.NIF.Comprobar_CIF_NIF_NIE(valor) = False Then
+				If Galvelor.EDN.Utiles.NIF.Comprobar_CIF_NIF_NIE(valor) = False Then
 					' Answering No keeps the invalid tax ID and lets the user leave the field.
 					If MsgBox("El NIF introducido es incorrecto. ¿Desea modificarlo?", MsgBoxStyle.YesNo, "NIF incorrecto") = MsgBoxResult.Yes Then
 						cambiarDeCampo = False
@@ -318,7 +318,7 @@ Public Class usrDepuracion
 
 			If valor <> "" Then
 				' Accepted if it is either a valid NIE or a valid NIF.
-				If (Adhoc.EDN.Utiles.NIF.Comprobar_NIE(valor) = False) AndAlso (Adhoc.EDN.Utiles.NIF.Comprobar_NIF(valor) = False) Then
+				If (Galvelor.EDN.Utiles.NIF.Comprobar_NIE(valor) = False) AndAlso (Galvelor.EDN.Utiles.NIF.Comprobar_NIF(valor) = False) Then
 					MsgBox("El DNI introducido es incorrecto.", MsgBoxStyle.Exclamation, "DNI incorrecto")
 					cambiarDeCampo = False
 				Else

@@ -10,7 +10,7 @@ namespace Cyrinex.Expertis.Business.General
     /// The mail accounts (tbMaestroCorreos, entity Correos): each row is the account of a user
     /// (Usuario) or of an entity whose documents are mailed (Entidad).
     /// </summary>
-    public class Correos : BusinessHelper
+    public partial class Correos : BusinessHelper
     {
         private const string cnEntidad = "tbMaestroCorreos";
 

@@ -95,7 +95,8 @@ namespace Cyrinex.Expertis.Business.General
         {
             Filter f = new Filter();
             f.Add(new StringFilterItem("IDTipoFichero", ModeloFacturae));
-            return AdminData.GetData("tbFicherosModeloDetalle", f, "IDTipoFichero, Pagina, Numero, RutaFichero");
+            DataTable dt = AdminData.GetEntityData("FicherosModeloDetalle", f);
+            return dt;
         }
     }
 }

@@ -1,7 +1,8 @@
 // Stands in for the tax agency's EMCS SOAP services (Agencia Tributaria, excise movement and
 // control system), which can't be reached here: a local HttpListener that answers the e-DA
 // submission (Ie815V32: CD815A in, CD801A or the refusal CD704A out) and its cancellation
-// (Ie810V32: CD810A in, CD810A confirmation or CD704A out) as the program's proxies send them.
+// (Ie810V32: CD810A in, CD810A confirmation or CD704A out) and the consignee's report of receipt
+// (Ie818V32: CD818A in, CD818A acknowledgement or CD704A out) as the program's proxies send them.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -14,11 +15,12 @@ using System.Xml;
 using System.Xml.Serialization;
 using Ie815 = Cyrinex.Expertis.Business.EMCS.IE815_DAA_Intra;
 using Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra;
+using Ie818 = Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra;
 
 namespace AeatEmcs
 {
     /// <summary>State of an e-DA the service registered.</summary>
-    public enum EstadoDocumento { Aceptado, Cancelado }
+    public enum EstadoDocumento { Aceptado, Cancelado, Recibido }
 
     /// <summary>An e-DA the service accepted: its reference code, the consignor's local reference and its state.</summary>
     public sealed class DocumentoRegistrado
@@ -31,6 +33,7 @@ namespace AeatEmcs
         public DateTime FechaValidacion;
         public EstadoDocumento Estado = EstadoDocumento.Aceptado;
         public string MotivoCancelacion;
+        public string ConclusionRecepcion;
     }
 
     /// <summary>
@@ -118,6 +121,7 @@ namespace AeatEmcs
             {
                 case "CD815A": respuesta = Presentar(Leer<Ie815.CD815AType>(peticion, "Ie815V32Ent.xsd")); break;
                 case "CD810A": respuesta = Cancelar(Leer<Ie810.CD810AType>(peticion, "Ie810V32Ent.xsd")); break;
+                case "CD818A": respuesta = Recepcion(Leer<Ie818.CD818AType>(peticion, "Ie818V32Ent.xsd")); break;
                 default: Responder(ctx, 500, Fallo("soap:Client", "Operación no reconocida: " + peticion.LocalName)); return;
             }
             Responder(ctx, 200, respuesta);
@@ -284,6 +288,56 @@ namespace AeatEmcs
                 }
             };
             return Sobre(Escribir(respuesta, "CD810A", "Ie810V32Sal.xsd"));
+        }
+
+        // Report of receipt: only of an e-DA the service registered and that is still open
+        // (neither cancelled nor already received); it closes the movement with its conclusion.
+        string Recepcion(Ie818.CD818AType msg)
+        {
+            var informe = msg.Body == null ? null : msg.Body.AcceptedOrRejectedReportOfReceipt;
+            var arc = informe == null || informe.ExciseMovementEaad == null ? null : informe.ExciseMovementEaad.AadReferenceCode;
+            var correlacion = msg.Header == null ? null : msg.Header.MessageIdentifier;
+            var emisor = msg.Header == null ? null : msg.Header.MessageSender;
+            string error = null;
+            DocumentoRegistrado doc = null;
+            lock (bloqueo)
+            {
+                if (string.IsNullOrEmpty(arc) || !documentos.TryGetValue(arc, out doc)) error = "No existe ningún documento con ese ARC.";
+                else if (doc.Estado != EstadoDocumento.Aceptado) error = "El documento no está en un estado que permita el certificado de recepción.";
+                else if (informe.ReportOfReceipt == null) error = "Falta la conclusión de la recepción.";
+                else { doc.Estado = EstadoDocumento.Recibido; doc.ConclusionRecepcion = XmlEnum(informe.ReportOfReceipt.GlobalConclusionOfReceipt); }
+            }
+            var ahora = DateTime.Now;
+            var cab = new Ie818.HeaderType { MessageSender = Receptor, MessageRecipient = emisor, DateOfPreparation = ahora.Date, TimeOfPreparation = ahora.ToString("HH:mm:ss"), MessageIdentifier = NuevoIdentificador(), CorrelationIdentifier = correlacion };
+            if (error != null)
+            {
+                var rechazo = new Ie818.CD704AType
+                {
+                    Header = cab,
+                    Body = new Ie818.BodyType2
+                    {
+                        GenericRefusalMessage = new Ie818.GenericRefusalMessageType
+                        {
+                            Attributes = new Ie818.AttributesType1 { AadReferenceCode = arc },
+                            FunctionalError = new[] { new Ie818.FunctionalErrorType { ErrorType = Ie818.FunctionalErrorCodes.Item12, ErrorLocation = "ExciseMovementEaad/AadReferenceCode", ErrorReason = error, OriginalAttributeValue = arc } }
+                        }
+                    }
+                };
+                return Sobre(Escribir(rechazo, "CD704A", "Ie704V32Sal.xsd"));
+            }
+            var respuesta = new Ie818.CD818AType1
+            {
+                Header = cab,
+                Body = new Ie818.BodyType1
+                {
+                    AcceptedOrRejectedReportOfReceipt = new Ie818.AcceptedOrRejectedReportOfReceiptType1
+                    {
+                        Attributes = new Ie818.AttributesType { DateAndTimeOfValidationOfReportOfReceipt = ahora, DateAndTimeOfValidationOfReportOfReceiptSpecified = true, CertificadoElectronico = "CSVR" + arc },
+                        ExciseMovementEaad = new Ie818.ExciseMovementEaadType1 { AadReferenceCode = arc, SequenceNumber = doc.Secuencia.ToString() }
+                    }
+                }
+            };
+            return Sobre(Escribir(respuesta, "CD818A", "Ie818V32Sal.xsd"));
         }
 
         static string XmlEnum(Enum valor)

@@ -10,7 +10,7 @@ using System.Runtime.InteropServices;
 namespace Excel
 {
     [ProgId("Excel.Application")]
-    public class Application
+    public partial class Application
     {
         bool visible;
 
@@ -43,7 +43,7 @@ namespace Excel
     }
 
     /// <summary>Excel's Workbooks collection: the open workbooks.</summary>
-    public class Workbooks
+    public partial class Workbooks
     {
         readonly Application application;
         internal readonly List<Workbook> Libros = new List<Workbook>();
@@ -52,11 +52,11 @@ namespace Excel
 
         public int Count { get { return Libros.Count; } }
 
-        /// <summary>A new, empty workbook with one sheet (Hoja1), as Excel adds one.</summary>
+        /// <summary>A new, empty workbook with the application's SheetsInNewWorkbook sheets (Hoja1, Hoja2, ...), as Excel adds one.</summary>
         public Workbook Add()
         {
             var libro = new Workbook(application, null);
-            libro.Worksheets.Agregar("Hoja1");
+            for (int i = 1; i <= Math.Max(1, application.SheetsInNewWorkbook); i++) libro.Worksheets.Agregar("Hoja" + i);
             Libros.Add(libro);
             if (application.Visible) libro.Mostrar();
             return libro;

@@ -6,7 +6,7 @@ using System;
 
 namespace Excel
 {
-    public class Range
+    public partial class Range
     {
         readonly Worksheet hoja;
         readonly bool porColumnas;

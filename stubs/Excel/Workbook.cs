@@ -7,7 +7,7 @@ using System.Collections.Generic;
 
 namespace Excel
 {
-    public class Workbook
+    public partial class Workbook
     {
         readonly Application application;
         VentanaLibro ventana;
@@ -93,7 +93,7 @@ namespace Excel
         public string Formato;
     }
 
-    public class Worksheet
+    public partial class Worksheet
     {
         /// <summary>Excel's sheet size (rows, columns).</summary>
         internal const int MaxFilas = 1048576, MaxColumnas = 16384;

@@ -17,7 +17,7 @@ namespace Janus.Windows.GridEX
         RowSelector = RowHeader,
         // A click on a record's cells (the purchase order screen, 046).
         Cells = Cell }
-    public enum NumericEditNullBehavior { AllowDBNull, AllowNull, BlanksControlValueAndHasErrorSetToNothing, ClearAlways, DBNull, Empty, EmptyString, KeepNull, Null, ResetValue, SetDBNullValue, SetToDBNull, SetToMinValue, StrictNull, UseEmptyStringForNull, ValidateZeroForValidValues, Value, ValueIsNull, Zero, ZeroOrNothing, ZeroValue }
+    public enum NumericEditNullBehavior { AllowDBNull, AllowNull, BlanksControlValueAndHasErrorSetToNothing, ClearAlways, DBNull, Empty, EmptyString, KeepNull, Null, ResetValue, SetDBNullValue, SetToDBNull, SetToMinValue, StrictNull, UseEmptyStringForNull, ValidateZeroForValidValues, Value, ValueIsNull, Zero, ZeroOrNothing, ZeroValue, Nothing = Null }
     public enum TextAlignment { Empty, Near, Center, Far }
     public enum ColumnType { Text, Button, CheckBox, Image, ImageAndText, TextBox }
     public enum RowType { Record, NewRecord, GroupHeader, GroupFooter, TotalRow, TableHeader, FilterRow }

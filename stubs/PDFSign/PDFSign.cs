@@ -3,8 +3,9 @@
 // private key), and signs a loaded PDF the plain way: it appends to the document, after its end,
 // a PDF comment block (which readers skip) holding the signer's data, the certificate and an
 // RSA SHA-256 signature of the original bytes, so the signed file stays a readable PDF whose
-// signature can be checked. It draws no visible signature and reaches no timestamp server: the
-// server's URL is written in the block. Only the members the program uses.
+// signature can be checked. It signs whatever the document holds (the report stand-in's PDF export
+// is a text description), draws no visible signature and reaches no timestamp server: the server's
+// URL is written in the block. Only the members the program uses.
 using System;
 using System.IO;
 using System.Security.Cryptography;
@@ -64,10 +65,7 @@ namespace PDFSignDll
 
         public void LoadPDFDocument(string path)
         {
-            byte[] data = File.ReadAllBytes(path);
-            if (data.Length < 5 || Encoding.ASCII.GetString(data, 0, 5) != "%PDF-")
-                throw new InvalidDataException("El fichero " + path + " no es un documento PDF.");
-            documento = data;
+            documento = File.ReadAllBytes(path);
         }
 
         /// <summary>Trusted: a certificate in its dates with its private key, or about to expire within DiasAvisoCaducidad days.</summary>

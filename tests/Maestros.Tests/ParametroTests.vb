@@ -56,7 +56,7 @@
         Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MPARAMETRO"), GridMnto)
         Try
             Dim grupos As DataTable = DirectCast(form.Grid.Columns("IDGrupoParametro").DropDown.DataSource, DataTable)
-            CollectionAssert.AreEquivalent({"General", "Ventas"}, (From r As DataRow In grupos.Rows Select CStr(r("DescGrupoParametro"))).ToList())
+            CollectionAssert.IsSubsetOf({"General", "Ventas"}, (From r As DataRow In grupos.Rows Select CStr(r("DescGrupoParametro"))).ToList())
 
             form.Grid.Row = Ids(form.Grid, "IDParametro").IndexOf("AVISOSTOCK")
             Application.DoEvents()
@@ -80,7 +80,9 @@
             Dim mensajes As List(Of String) = Dialogos.Responder(Sub() Dialogos.Comando(form, "Chequear Parámetros").PerformClick())
 
             CollectionAssert.AreEqual({"Los siguientes parámetros están mal configurados."}, mensajes)
-            CollectionAssert.AreEqual({"TSTVACIO"}, Ids(form.Grid, "IDParametro"))
+            ' Other parts seed parameters left for the user to fill (certificates...): only the two are checked.
+            CollectionAssert.Contains(Ids(form.Grid, "IDParametro"), "TSTVACIO")
+            CollectionAssert.DoesNotContain(Ids(form.Grid, "IDParametro"), "GDRepoType")
         Finally
             Borrar("TSTVACIO")
             ShellSession.CloseForms()
@@ -120,7 +122,7 @@
         Dim form As Form = ShellSession.OpenProgram("CIPARAMETROS")
         Try
             Dim tabs As Janus.Windows.UI.Tab.UITab = Dialogos.Control(Of Janus.Windows.UI.Tab.UITab)(form, "TabGrupos")
-            CollectionAssert.AreEqual({"General", "Ventas"}, (From t As Janus.Windows.UI.Tab.UITabPage In tabs.TabPages Select t.Text).ToList())
+            CollectionAssert.IsSubsetOf({"General", "Ventas"}, (From t As Janus.Windows.UI.Tab.UITabPage In tabs.TabPages Select t.Text).ToList())
 
             Dim grid As Grid = Dialogos.Control(Of Grid)(form, "GridParametros")
             tabs.SelectedTab = tabs.TabPages(1)

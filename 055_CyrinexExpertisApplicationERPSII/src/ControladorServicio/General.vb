@@ -14,6 +14,8 @@ Namespace ControladorServicio
         ''' <param name="obj">Objeto que se desea convertir</param>
         ''' <param name="tiposalida">Tipo al que se desea convertir</param>
         Public Shared Function Convertir(ByVal obj As Object, ByVal tiposalida As Type) As Object
+            ' An element of an array of values (codes, enumerations) is a value: it is taken as it is.
+            If tiposalida.IsValueType OrElse tiposalida Is GetType(String) Then Return ValorEnumerado(obj, tiposalida)
 
             Dim salida As Object = Activator.CreateInstance(tiposalida)
             Dim tipoorigen As Type = obj.GetType
@@ -32,7 +34,7 @@ Namespace ControladorServicio
                         'Cuando la propiedad de salida no corresponde a un array
                         If Not propiedadsalida.PropertyType.IsArray Then
                             If propiedadsalida.PropertyType.IsValueType Then
-                                propiedadsalida.SetValue(salida, valorprop, Nothing)
+                                propiedadsalida.SetValue(salida, ValorEnumerado(valorprop, propiedadsalida.PropertyType), Nothing)
 
                             ElseIf propiedadsalida.PropertyType Is GetType(String) Then
                                 propiedadsalida.SetValue(salida, valorprop, Nothing)
@@ -145,6 +147,18 @@ Namespace ControladorServicio
 
             Return propertyobj
 
+        End Function
+
+        ''' <summary>
+        ''' Each contract has its own enumerations: a member of one is taken into the other's by its name
+        ''' (the agency's code), or else by its value; any other value is taken as it is.
+        ''' </summary>
+        Private Shared Function ValorEnumerado(ByVal valor As Object, ByVal tipo As Type) As Object
+            If tipo.IsEnum AndAlso Not valor Is Nothing AndAlso valor.GetType.IsEnum AndAlso Not valor.GetType Is tipo Then
+                If [Enum].IsDefined(tipo, valor.ToString()) Then Return [Enum].Parse(tipo, valor.ToString())
+                Return [Enum].ToObject(tipo, Convert.ToInt64(valor))
+            End If
+            Return valor
         End Function
 
     End Class

@@ -19,19 +19,19 @@ Namespace IE801Rc_DAA_Intra
     Public Enum CategoryOfWineProduct
         
         <System.Xml.Serialization.XmlEnumAttribute("1")>  _
-        Item1
+        NoEspumoso
         
         <System.Xml.Serialization.XmlEnumAttribute("2")>  _
-        Item2
+        Espumoso
         
         <System.Xml.Serialization.XmlEnumAttribute("3")>  _
-        Item3
+        Aromatizado
         
         <System.Xml.Serialization.XmlEnumAttribute("4")>  _
-        Item4
+        BebidaAromatizadaAVino
         
         <System.Xml.Serialization.XmlEnumAttribute("5")>  _
-        Item5
+        CocktelAromatizadodeProductosVitivinicolas
     End Enum
     
     ''' <summary>
@@ -47,31 +47,31 @@ Namespace IE801Rc_DAA_Intra
     Public Enum DestinationTypeCode
         
         <System.Xml.Serialization.XmlEnumAttribute("1")>  _
-        Item1
+        DestinoNormal
         
         <System.Xml.Serialization.XmlEnumAttribute("2")>  _
-        Item2
+        Interrumpido
         
         <System.Xml.Serialization.XmlEnumAttribute("3")>  _
-        Item3
+        OperacionIniciadaModificadaConFin
         
         <System.Xml.Serialization.XmlEnumAttribute("4")>  _
-        Item4
+        OperacionFinalizadaReenvioDeProductos
         
         <System.Xml.Serialization.XmlEnumAttribute("5")>  _
-        Item5
+        RechazadoReenvioDeProductos
         
         ''' <summary>
         ''' Sits ahead of Item6; moving it changes its integer value.
         ''' </summary>
         <System.Xml.Serialization.XmlEnumAttribute("8")>  _
-        Item8
+        OperacionFinalizadaDevolucion
         
         <System.Xml.Serialization.XmlEnumAttribute("6")>  _
-        Item6
+        RechazoDevolucion
         
         <System.Xml.Serialization.XmlEnumAttribute("7")>  _
-        Item7
+        RechazoDevolucionReenvioProductos
     End Enum
     
     ''' <summary>
@@ -101,19 +101,19 @@ Namespace IE801Rc_DAA_Intra
     Public Enum GuarantorTypeCode
         
         <System.Xml.Serialization.XmlEnumAttribute("1")>  _
-        Item1
+        GeneralATodaLaUE
         
         <System.Xml.Serialization.XmlEnumAttribute("2")>  _
-        Item2
+        TransportistaEnAduanaDeSalida
         
         <System.Xml.Serialization.XmlEnumAttribute("3")>  _
         Item3
         
         <System.Xml.Serialization.XmlEnumAttribute("4")>  _
-        Item4
+        OperadorEnAduanaDeDestino
         
         <System.Xml.Serialization.XmlEnumAttribute("12")>  _
-        Item12
+        TransportistaEnAduanaDeSalidaYGeneralATodaLaUE
         
         <System.Xml.Serialization.XmlEnumAttribute("13")>  _
         Item13
@@ -122,13 +122,13 @@ Namespace IE801Rc_DAA_Intra
         Item14
         
         <System.Xml.Serialization.XmlEnumAttribute("23")>  _
-        Item23
+        GeneralATodasLaUeYTransportista
         
         <System.Xml.Serialization.XmlEnumAttribute("24")>  _
-        Item24
+        TransportistaEnAduanaDeSalidaYOperadorEnAduanaDeDestino
         
         <System.Xml.Serialization.XmlEnumAttribute("34")>  _
-        Item34
+        GeneralATodasLaUeYOperadorEnAduanaDeDestino
         
         <System.Xml.Serialization.XmlEnumAttribute("123")>  _
         Item123
@@ -137,10 +137,10 @@ Namespace IE801Rc_DAA_Intra
         Item124
         
         <System.Xml.Serialization.XmlEnumAttribute("134")>  _
-        Item134
+        OperadorEnAduanaDeDestinoYGeneralATodasLaUe
         
         <System.Xml.Serialization.XmlEnumAttribute("234")>  _
-        Item234
+        TransportistaEnAduanaDeSalidaYGeneralATodasLaUeYOperadorEnAduanaDeDestino
         
         <System.Xml.Serialization.XmlEnumAttribute("1234")>  _
         Item1234
@@ -150,7 +150,7 @@ Namespace IE801Rc_DAA_Intra
         ''' integer.
         ''' </summary>
         <System.Xml.Serialization.XmlEnumAttribute("5")>  _
-        Item5
+        NoGarantizado
     End Enum
     
     ''' <summary>

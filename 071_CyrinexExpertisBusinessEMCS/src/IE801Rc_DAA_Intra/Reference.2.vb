@@ -20,16 +20,16 @@ Namespace IE801Rc_DAA_Intra
         ''' value, so Item1 is 0.
         ''' </summary>
         <System.Xml.Serialization.XmlEnumAttribute("1")> _
-        Item1
+        Expedidor
 
         <System.Xml.Serialization.XmlEnumAttribute("2")> _
-        Item2
+        Destinatario
 
         <System.Xml.Serialization.XmlEnumAttribute("3")> _
-        Item3
+        ResponsableDelTransporte
 
         <System.Xml.Serialization.XmlEnumAttribute("4")> _
-        Item4
+        Transportista
     End Enum
 End Namespace
 

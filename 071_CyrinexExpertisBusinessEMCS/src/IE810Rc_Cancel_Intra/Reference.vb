@@ -498,8 +498,6 @@ Namespace IE810Rc_Cancel_Intra
         End Property
     End Class
 
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.7905")> _
-    Public Delegate Sub Ie810RcV32CompletedEventHandler(ByVal sender As Object, ByVal e As Ie810RcV32CompletedEventArgs)
 
     ''' <summary>
     ''' Completion arguments for Ie810RcV32Async, holding the single reply in results(0).

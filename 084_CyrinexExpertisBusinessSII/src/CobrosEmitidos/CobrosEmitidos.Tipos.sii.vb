@@ -1151,6 +1151,8 @@ Namespace CobrosEmitidos
         ConDatos
 
         SinDatos
+        ' The SII screens' (055) name for a query that returned records.
+        <System.Xml.Serialization.XmlIgnore()> SinErrores = ConDatos
     End Enum
 
     ' SimplificadaCualificadaType: from 137_CyrinexExpertisBusinessSIIFactur/src/Reference.9.vb

@@ -824,6 +824,8 @@ Namespace FacturasEmitidas
         ' agency accepted, and a line left without a state (CInt(True) = -1).
         <System.Xml.Serialization.XmlIgnore()> Aceptado = Correcto
         <System.Xml.Serialization.XmlIgnore()> Cancelado = -1
+        ' The SII screens' (055) name for a line the agency accepted.
+        <System.Xml.Serialization.XmlIgnore()> Correcta = Correcto
         End Enum
 
     ' FacturaARType: from 137_CyrinexExpertisBusinessSIIFactur/src/Reference.9.vb
@@ -1032,6 +1034,8 @@ Namespace FacturasEmitidas
         ConDatos
 
         SinDatos
+        ' The SII screens' (055) name for a query that returned records.
+        <System.Xml.Serialization.XmlIgnore()> Correcta = ConDatos
     End Enum
 
     ' SimplificadaCualificadaType: from 137_CyrinexExpertisBusinessSIIFactur/src/Reference.9.vb

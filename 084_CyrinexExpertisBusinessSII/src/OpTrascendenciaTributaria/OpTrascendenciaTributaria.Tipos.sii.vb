@@ -1137,6 +1137,8 @@ Namespace OpTrascendenciaTributaria
         ConDatos
 
         SinDatos
+        ' The SII screens' (055) name for a query that returned records.
+        <System.Xml.Serialization.XmlIgnore()> ConsultaCorrecta = ConDatos
     End Enum
 
     ' SimplificadaCualificadaType: from 137_CyrinexExpertisBusinessSIIFactur/src/Reference.9.vb

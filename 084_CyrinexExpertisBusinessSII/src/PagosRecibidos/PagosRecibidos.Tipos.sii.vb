@@ -1746,6 +1746,8 @@ Namespace PagosRecibidos
         ConDatos
 
         SinDatos
+        ' The SII screens' (055) name for a query that returned records.
+        <System.Xml.Serialization.XmlIgnore()> Correcta = ConDatos
     End Enum
 
     ' SimplificadaCualificadaType: from 137_CyrinexExpertisBusinessSIIFactur/src/Reference.9.vb

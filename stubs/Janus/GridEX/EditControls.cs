@@ -294,6 +294,9 @@ namespace Janus.Windows.GridEX.EditControls
             CheckValueChanged();
         }
 
+        // A value set that the list doesn't hold is kept as it was set (as the Janus combo keeps its Value), while
+        // the box shows it as text; typing other text drops it.
+        object looseValue;
         /// <summary>
         /// The value (ValueMember) of the selected item; Nothing when none is selected, as Janus gives
         /// it (the screens compare an unset combo with a value, "cbo.Value <> 2", before they fill it).
@@ -302,12 +305,14 @@ namespace Janus.Windows.GridEX.EditControls
         {
             get
             {
+                if (cb.SelectedIndex < 0 && looseValue != null && cb.Text == Convert.ToString(looseValue)) return looseValue;
                 if (cb.SelectedIndex < 0) return cb.DataSource == null && cb.DropDownStyle != ComboBoxStyle.DropDownList && cb.Text.Length > 0 ? cb.Text : null;
                 if (string.IsNullOrEmpty(cb.ValueMember)) return cb.SelectedItem;
                 return cb.SelectedValue ?? DBNull.Value;
             }
             set
             {
+                looseValue = null;
                 if (value == null || value is DBNull) { cb.SelectedIndex = -1; if (cb.DropDownStyle != ComboBoxStyle.DropDownList) cb.Text = ""; CheckValueChanged(); return; }
                 int found = -1;
                 for (int i = 0; i < cb.Items.Count; i++)
@@ -316,7 +321,7 @@ namespace Janus.Windows.GridEX.EditControls
                     if (DataHelper.ValuesEqual(iv, value)) { found = i; break; }
                 }
                 cb.SelectedIndex = found;
-                if (found < 0 && cb.DropDownStyle != ComboBoxStyle.DropDownList) cb.Text = Convert.ToString(value);
+                if (found < 0 && cb.DropDownStyle != ComboBoxStyle.DropDownList) { cb.Text = Convert.ToString(value); looseValue = value; }
                 CheckValueChanged();
             }
         }

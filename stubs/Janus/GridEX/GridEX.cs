@@ -424,6 +424,7 @@ namespace Janus.Windows.GridEX
                 dc.Resizable = c.AllowSize ? DataGridViewTriState.True : DataGridViewTriState.False;
                 var st = dc.DefaultCellStyle;
                 st.Format = c.FormatString ?? "";
+                st.NullValue = c.NullText ?? "";
                 st.Alignment = ToAlignment(c.TextAlignment != TextAlignment.Empty ? c.TextAlignment : c.CellStyle.TextAlignment, c);
                 if (!c.CellStyle.BackColor.IsEmpty) st.BackColor = c.CellStyle.BackColor;
                 if (!c.CellStyle.ForeColor.IsEmpty) st.ForeColor = c.CellStyle.ForeColor;
@@ -794,7 +795,7 @@ namespace Janus.Windows.GridEX
 
         internal string FormatCellText(GridEXColumn column, object value)
         {
-            if (value == null || value is DBNull) return "";
+            if (value == null || value is DBNull) return column.NullText ?? "";
             if (column.HasValueList)
             {
                 var i = column.ValueList.GetItemByValue(value);

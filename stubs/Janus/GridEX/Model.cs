@@ -85,7 +85,7 @@ namespace Janus.Windows.GridEX
     }
 
     /// <summary>Collection of format styles by key (GridEX.FormatStyles).</summary>
-    public class GridEXFormatStyleCollection : Janus.Data.JanusCollectionBase
+    public partial class GridEXFormatStyleCollection : Janus.Data.JanusCollectionBase
     {
         public GridEXFormatStyle this[int index] { get { return (GridEXFormatStyle)List[index]; } }
         public GridEXFormatStyle this[string key]
@@ -217,7 +217,7 @@ namespace Janus.Windows.GridEX
             }
         }
         public int Width { get { return width; } set { width = value; Changed(false); } }
-        public EditType EditType { get { return editType; } set { editType = value; Changed(true); } }
+        public EditType EditType { get { return editType; } set { if (editType == value) return; editType = value; Changed(true); } }
         public EditType EditTypeResolved { get { return editType == EditType.Default ? EditType.TextBox : editType; } set { EditType = value; } }
         public ColumnType ColumnType { get { return columnType; } set { columnType = value; Changed(true); } }
         public ButtonStyle ButtonStyle { get { return buttonStyle; } set { buttonStyle = value; Changed(false); } }

@@ -125,7 +125,7 @@ Namespace Expertis.Application.ERP.EMCS
 
                 ' Elementos del elemento Object
 
-                Dim doc As New Xml.XmlDocument
+                Dim doc As New System.Xml.XmlDocument
                 ' Definición del elemento "raiz" del contenido (En este caso de ejemplo <ExampleXML>)
                 Dim xml_raiz As XmlNode = doc.CreateNode(System.Xml.XmlNodeType.Element, ds.XMLRaiz_Name, String.Empty)
 
@@ -337,7 +337,7 @@ Namespace Expertis.Application.ERP.EMCS
 
                 ' Elementos del elemento Object
 
-                Dim doc As New Xml.XmlDocument
+                Dim doc As New System.Xml.XmlDocument
                 ' Definición del elemento "raiz" del contenido (En este caso de ejemplo <ExampleXML>)
                 Dim xml_raiz As XmlNode = doc.CreateNode(System.Xml.XmlNodeType.Element, ds.XMLRaiz_Name, String.Empty)
 

@@ -10,7 +10,7 @@ Public Class frmCAEs
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         Dim dtVista As DataTable = Me.Grid.DataSource
         Try
-            Dim oCodigos As New Lornezo.Business.EMCS.EMCSCodigos
+            Dim oCodigos As New Business.EMCS.EMCSCodigos
             oCodigos.Update(dtVista)
         Catch
         Finally
@@ -30,7 +30,7 @@ Public Class frmCAEs
         ' reappear on the next load.
         fil.Add(New Expertis.Engine.FilterItem("TipoCodigo", 400))
 
-        Dim dt As DataTable = (New Lornezo.Business.EMCS.EMCSCodigos).Filter(fil)
+        Dim dt As DataTable = (New Business.EMCS.EMCSCodigos).Filter(fil)
         Me.Grid.DataSource = dt
         Me.Grid.Columns("TipoCodigo").DefaultValue = 400
         Me.Grid.Columns("FechaInicio").DefaultValue = Today

@@ -1,8 +1,8 @@
 Imports Cyrinex.Expertis.Application.ERP.BodegaSilicie
-Namespace Global.Cyrinex.Lornezo.Application.ERP.BodegaSilicie
+Namespace Global.Cyrinex.Expertis.Application.ERP.BodegaSilicie
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class BdgMntoSilicieUdMedida
-    Inherits Cyrinex.Lornezo.Engine.UI.CIMnto
+    Inherits Cyrinex.Expertis.Engine.UI.CIMnto
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -26,8 +26,8 @@ Partial Public Class BdgMntoSilicieUdMedida
     Private Sub InitializeComponent()
         Dim Grid_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BdgMntoSilicieUdMedida))
-        Me.AdvIDUdMedida = New Cyrinex.Lornezo.Engine.UI.AdvSearch()
-        Me.lblIDUdMedida = New Cyrinex.Lornezo.Engine.UI.Label()
+        Me.AdvIDUdMedida = New Cyrinex.Expertis.Engine.UI.AdvSearch()
+        Me.lblIDUdMedida = New Cyrinex.Expertis.Engine.UI.Label()
         Me.FilterPanel.SuspendLayout()
         Me.CIMntoGridPanel.SuspendLayout()
         CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -117,8 +117,8 @@ Partial Public Class BdgMntoSilicieUdMedida
 
     End Sub
 
-    Public WithEvents lblIDUdMedida As Cyrinex.Lornezo.Engine.UI.Label
-    Public WithEvents AdvIDUdMedida As Cyrinex.Lornezo.Engine.UI.AdvSearch
+    Public WithEvents lblIDUdMedida As Cyrinex.Expertis.Engine.UI.Label
+    Public WithEvents AdvIDUdMedida As Cyrinex.Expertis.Engine.UI.AdvSearch
 
 End Class
 End Namespace

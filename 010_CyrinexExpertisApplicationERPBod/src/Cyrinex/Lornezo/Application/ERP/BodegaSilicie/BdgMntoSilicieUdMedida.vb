@@ -1,11 +1,11 @@
 Imports Cyrinex.Expertis.Application.ERP.BodegaSilicie
-Imports Cyrinex.Lornezo.Engine
-Imports Cyrinex.Lornezo.Engine.BE
-Imports Cyrinex.Lornezo.Engine.DD
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Business.BodegaSilicie
+Imports Cyrinex.Expertis.Engine
+Imports Cyrinex.Expertis.Engine.BE
+Imports Cyrinex.Expertis.Engine.DD
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Business.BodegaSilicie
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.BodegaSilicie
+Namespace Global.Cyrinex.Expertis.Application.ERP.BodegaSilicie
 Public Class BdgMntoSilicieUdMedida
 
 #Region " Código generado por el Diseñador de Windows Forms "
@@ -23,17 +23,17 @@ Public Class BdgMntoSilicieUdMedida
 
     Protected Overridable Sub LoadGridActions()
 
-        Grid.Actions.Add(cnABRIR_UDMEDIDA, New ActionProcedure(AddressOf AccionAbrirUDMedida), LornezoApp.GetIcon("xMedida.ico", Nothing))
+        Grid.Actions.Add(cnABRIR_UDMEDIDA, New ActionProcedure(AddressOf AccionAbrirUDMedida), ExpertisApp.GetIcon("xMedida.ico", Nothing))
 
     End Sub
 
     Protected Overridable Sub LoadEnums()
-        Dim objBusiness As New Cyrinex.Lornezo.Business.BodegaSilicie.BdgSilicieListaCodigosLinea
+        Dim objBusiness As New Cyrinex.Expertis.Business.BodegaSilicie.BdgSilicieListaCodigosLinea
         Dim dt As DataTable
 
         ' An empty filter fetches every line of every list; only the unit-of-measure list goes to
         ' the dropdown.
-        dt = objBusiness.Filter(New Cyrinex.Lornezo.Engine.Filter, Nothing, Nothing)
+        dt = objBusiness.Filter(New Cyrinex.Expertis.Engine.Filter, Nothing, Nothing)
         ' With no lines the dropdown stays unbound.
         If dt.Rows.Count <> 0 Then
             Dim dtLista As DataTable = GeneralSilicie.LoadLista(dt, SilicieListaCodigos.UnidMedida)
@@ -46,7 +46,7 @@ Public Class BdgMntoSilicieUdMedida
         GeneralSilicie.AbrirUDMedida()
     End Sub
 
-    Protected Overridable Sub BdgMntoSilicieUdMedida_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Lornezo.Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
+    Protected Overridable Sub BdgMntoSilicieUdMedida_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
         e.Filter.Add("IDUdMedida", FilterOperator.Equal, AdvIDUdMedida.Value, FilterType.String)
     End Sub
 

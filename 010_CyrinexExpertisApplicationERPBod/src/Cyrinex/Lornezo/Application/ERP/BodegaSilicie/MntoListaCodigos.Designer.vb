@@ -1,8 +1,8 @@
 Imports Cyrinex.Expertis.Application.ERP.BodegaSilicie
-Namespace Global.Cyrinex.Lornezo.Application.ERP.BodegaSilicie
+Namespace Global.Cyrinex.Expertis.Application.ERP.BodegaSilicie
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MntoListaCodigos
-    Inherits Cyrinex.Lornezo.Engine.UI.SimpleMnto
+    Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,12 +27,12 @@ Partial Class MntoListaCodigos
         Me.components = New System.ComponentModel.Container()
         Dim grdCodigos_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MntoListaCodigos))
-        Me.pnlCabecera = New Cyrinex.Lornezo.Engine.UI.Panel()
-        Me.txtDescLista = New Cyrinex.Lornezo.Engine.UI.TextBox()
-        Me.lblDescLista = New Cyrinex.Lornezo.Engine.UI.Label()
-        Me.lblIDLista = New Cyrinex.Lornezo.Engine.UI.Label()
-        Me.txtIDLista = New Cyrinex.Lornezo.Engine.UI.TextBox()
-        Me.grdCodigos = New Cyrinex.Lornezo.Engine.UI.Grid()
+        Me.pnlCabecera = New Cyrinex.Expertis.Engine.UI.Panel()
+        Me.txtDescLista = New Cyrinex.Expertis.Engine.UI.TextBox()
+        Me.lblDescLista = New Cyrinex.Expertis.Engine.UI.Label()
+        Me.lblIDLista = New Cyrinex.Expertis.Engine.UI.Label()
+        Me.txtIDLista = New Cyrinex.Expertis.Engine.UI.TextBox()
+        Me.grdCodigos = New Cyrinex.Expertis.Engine.UI.Grid()
         CType(Me.ToolBar, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UiCommandManager1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -127,7 +127,7 @@ Partial Class MntoListaCodigos
         Me.LastUsedDescFields = "IDLista"
         Me.Name = "MntoListaCodigos"
         Me.NavigationFields = "IDLIsta"
-        Me.NoEditableControls = New Cyrinex.Lornezo.Engine.UI.NoEditableControls(New System.Windows.Forms.Control() {Me.txtIDLista})
+        Me.NoEditableControls = New Cyrinex.Expertis.Engine.UI.NoEditableControls(New System.Windows.Forms.Control() {Me.txtIDLista})
         Me.Text = "MntoListaCodigos"
         CType(Me.ToolBar, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MenuBar, System.ComponentModel.ISupportInitialize).EndInit()
@@ -139,11 +139,11 @@ Partial Class MntoListaCodigos
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents pnlCabecera As Cyrinex.Lornezo.Engine.UI.Panel
-    Friend WithEvents grdCodigos As Cyrinex.Lornezo.Engine.UI.Grid
-    Friend WithEvents lblIDLista As Cyrinex.Lornezo.Engine.UI.Label
-    Friend WithEvents txtIDLista As Cyrinex.Lornezo.Engine.UI.TextBox
-    Friend WithEvents txtDescLista As Cyrinex.Lornezo.Engine.UI.TextBox
-    Friend WithEvents lblDescLista As Cyrinex.Lornezo.Engine.UI.Label
+    Friend WithEvents pnlCabecera As Cyrinex.Expertis.Engine.UI.Panel
+    Friend WithEvents grdCodigos As Cyrinex.Expertis.Engine.UI.Grid
+    Friend WithEvents lblIDLista As Cyrinex.Expertis.Engine.UI.Label
+    Friend WithEvents txtIDLista As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents txtDescLista As Cyrinex.Expertis.Engine.UI.TextBox
+    Friend WithEvents lblDescLista As Cyrinex.Expertis.Engine.UI.Label
 End Class
 End Namespace

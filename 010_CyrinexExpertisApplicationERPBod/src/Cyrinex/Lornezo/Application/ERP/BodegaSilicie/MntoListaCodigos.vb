@@ -1,10 +1,10 @@
 Option Compare Text
 
 Imports Cyrinex.Expertis.Application.ERP.BodegaSilicie
-Imports Cyrinex.Lornezo.Engine.UI
-Imports Cyrinex.Lornezo.Engine.DD
+Imports Cyrinex.Expertis.Engine.UI
+Imports Cyrinex.Expertis.Engine.DD
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.BodegaSilicie
+Namespace Global.Cyrinex.Expertis.Application.ERP.BodegaSilicie
 Public Class MntoListaCodigos
 
 #Region " Código generado por el Diseñador de Windows Forms "
@@ -12,7 +12,7 @@ Public Class MntoListaCodigos
 
 #End Region
 
-    Protected Overridable Sub MntoListaCodigos_Navigated(ByVal sender As Object, ByVal e As Cyrinex.Lornezo.Engine.UI.NavigatedEventArgs) Handles MyBase.Navigated
+    Protected Overridable Sub MntoListaCodigos_Navigated(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.NavigatedEventArgs) Handles MyBase.Navigated
         LoadColumnasGrid()
     End Sub
 

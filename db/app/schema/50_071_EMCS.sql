@@ -1,0 +1,415 @@
+-- 071 EMCS (excise movement and control system): the DAA (e-DA) documents, their lines, transport
+-- units, documents, packages and wine operations (the part's LINQ mappings and data classes name
+-- the columns), the control records of each message sent or received (tbDaaControlEMCS), the inbox
+-- of the agency's messages (tbEMCSBandejaEntrada), and the views the messages are built from, with
+-- the columns under the agency's element names.
+
+CREATE TABLE IF NOT EXISTS "tbDaaCabecera" (
+    "IDDaa" uuid NOT NULL,
+    "NDaa" varchar(25),
+    "IDContador" varchar(10),
+    "RegimenFiscal" varchar(10),
+    "TestEMCS" boolean,
+    "EmisorMensaje" varchar(18),
+    "NombreEmisorMensaje" varchar(600),
+    "DestinatarioMensaje" varchar(10),
+    "FechaPreparacion" timestamp,
+    "HoraPreparacion" timestamp,
+    "IDMensaje" varchar(20),
+    "CMensaje" varchar(40),
+    "TipoInformacion" varchar(10),
+    "IndicadorPresentacionDiferida" boolean,
+    "TipoDAA" integer,
+    "TipoEnvioDAA" integer,
+    "LenguaGruposDatos" varchar(10),
+    "SYNOLORDestinatario" varchar(18),
+    "Destinatario" varchar(600),
+    "DireccionDestinatario" varchar(300),
+    "CodPostalDestinatario" varchar(25),
+    "PoblacionDestinatario" varchar(200),
+    "SYNOLORExpedidor" varchar(18),
+    "Expedidor" varchar(600),
+    "DireccionExpedidor" varchar(100),
+    "CodPostalExpedidor" varchar(25),
+    "PoblacionExpedidor" varchar(100),
+    "SYNOLORLugarDespacho" varchar(18),
+    "LugarDespacho" varchar(600),
+    "DireccionLugarDespacho" varchar(100),
+    "CodPostalLugarDespacho" varchar(25),
+    "PoblacionLugarDespacho" varchar(100),
+    "CodigoAduanaImportacion" varchar(10),
+    "EstadoMiembro" varchar(100),
+    "NumeroCertificado" varchar(100),
+    "IDCAELugarEntrega" varchar(25),
+    "RazonSocialLugarEntrega" varchar(300),
+    "DireccionLugarEntrega" varchar(100),
+    "CodPostalLugarEntrega" varchar(25),
+    "PoblacionLugarEntrega" varchar(100),
+    "CodigoAduanaExportacion" varchar(10),
+    "CodigoAduanaDespacho" varchar(10),
+    "NIFResponsableTransporte" varchar(25),
+    "ResponsableTransporte" varchar(300),
+    "DireccionResponableTransporte" varchar(300),
+    "CodigoPostalResponableTransporte" varchar(300),
+    "PoblacionResponableTransporte" varchar(300),
+    "NIFTransportista" varchar(25),
+    "Transportista" varchar(300),
+    "DireccionTransportista" varchar(300),
+    "CodigoPostalTransportista" varchar(300),
+    "PoblacionTransportista" varchar(300),
+    "IDPaisTransportista" varchar(10),
+    "DuracionTransporte" varchar(25),
+    "CodigoTipoDestino" integer,
+    "OrganizacionTransporte" varchar(10),
+    "IDModoTransporte" varchar(10),
+    "CodigoMedioTransporte" varchar(10),
+    "InfoExtraMedioTransporte" varchar(600),
+    "TipoGarante" varchar(10),
+    "SYNOLORGarante" varchar(300),
+    "NumeroGarante" varchar(300),
+    "Garante" varchar(300),
+    "DireccionGarante" varchar(300),
+    "CodigoPostalDireccionGarante" varchar(300),
+    "PoblacionGarante" varchar(300),
+    "NumeroDocumento" varchar(25),
+    "FechaDocumento" timestamp,
+    "TipoExpedidorDocumento" varchar(10),
+    "FechaDespacho" timestamp,
+    "HoraDespacho" timestamp,
+    "AutCesionInfAgri" boolean,
+    "DuaImportacion01" varchar(25),
+    "DuaImportacion02" varchar(25),
+    "DuaImportacion03" varchar(25),
+    "DuaImportacion04" varchar(25),
+    "DuaImportacion05" varchar(25),
+    "DuaImportacion06" varchar(25),
+    "DuaImportacion07" varchar(25),
+    "DuaImportacion08" varchar(25),
+    "DuaImportacion09" varchar(25),
+    "UltimoMessageIdentifier" varchar(50),
+    "UltimoMessageIdentifierCancelacion" varchar(50),
+    "UltimoMessageIdentifierPerdidasExcesos" varchar(50),
+    "UltimoFicheroEnviado" varchar(200),
+    "UltimoFicheroEnviadoCancelacion" varchar(200),
+    "UltimoFicheroEnviadoPerdidasExcesos" varchar(200),
+    "AadReferenceCode" varchar(50),
+    "DateAndTimeOfValidationOfPerdidasExcesos" varchar(50),
+    "DateAndTimeOfValidationOfEaad" varchar(50),
+    "DateAndTimeOfValidationOfCancellation" varchar(50),
+    "CertificadoElectronico" varchar(50),
+    "CertificadoElectronicoCancelacion" varchar(50),
+    "CertificadoElectronicoPerdidasExcesos" varchar(50),
+    "CodigoCancelacion" varchar(50),
+    "DescMotivoCancelacion" varchar(250),
+    "Garantia" varchar(300),
+    "TipoDestinoInterno" varchar(10),
+    "NIFDestinatario" varchar(25),
+    "TipoOrganismoExento" varchar(10),
+    "IDPaisOrganismoExento" varchar(10),
+    "CodigoMedioTransporteInterno" varchar(10),
+    "UnidadTransporteInterno" varchar(10),
+    "IDPaisDetalleTransporte" varchar(10),
+    "CodigoAutoridadExpedicion" varchar(10),
+    "CodigoAutoridadDestino" varchar(10),
+    "CesionInformacion" varchar(10),
+    "FechaIntroduccion" timestamp,
+    "IDDireccionDestino" integer,
+    "IDDireccionEntrega" integer,
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    "NumeroSecuenciaPerExc" varchar(10),
+    "FechaAnalisisPerExc" timestamp,
+    "CIFExpedidor" varchar(25),
+    "IDPaisDestinatario" varchar(10),
+    "ISOPaisDestinatario" varchar(5),
+    "ISOPaisOrganismoExento" varchar(5),
+    "ISOPaisTransportista" varchar(5),
+    "IDTipoDocumento" varchar(3),
+    "FechaRecepcion" timestamp,
+    "ResultadoRecepcion" varchar(10),
+    "InformacionComplementaria" varchar(500),
+    "DaaRecepcion" boolean,
+    "UltimoMessageIdentifierRc" varchar(50),
+    "UltimoMessageIdentifierRcCancelacion" varchar(50),
+    "UltimoMessageIdentifierRcPerdidasExcesos" varchar(50),
+    "UltimoFicheroEnviadoRc" varchar(200),
+    "UltimoFicheroEnviadoRcCancelacion" varchar(200),
+    "UltimoFicheroEnviadoRcPerdidasExcesos" varchar(200),
+    "DateAndTimeOfValidationOfEaadRc" varchar(50),
+    "DateAndTimeOfValidationOfCancellationRc" varchar(50),
+    "DateAndTimeOfValidationOfPerdidasExcesosRc" varchar(50),
+    "CertificadoElectronicoRc" varchar(50),
+    "CertificadoElectronicoCancelacionRc" varchar(50),
+    "CertificadoElectronicoPerdidasExcesosRc" varchar(50),
+    "SuNDaa" varchar(50),
+    "ArcSecuencia" integer,
+    PRIMARY KEY ("IDDaa")
+);
+
+CREATE TABLE IF NOT EXISTS "tbDaaLinea" (
+    "IDDaaLinea" uuid NOT NULL,
+    "IDDaa" uuid NOT NULL,
+    "NumeroRegistro" varchar(10),
+    "CodigoProductoImpuestos" varchar(10),
+    "CodNC1" varchar(8),
+    "Volumen_litros" numeric(23,8),
+    "PesoBruto_Kg" numeric(23,8),
+    "PesoNeto_Kg" numeric(23,8),
+    "Grado" numeric(23,8),
+    "GradoPlat" numeric(23,8),
+    "MarcaFiscal" varchar(25),
+    "MarcaFiscalFlag" varchar(25),
+    "DiseñoOrigen" varchar(25),
+    "TamanoProductor" varchar(25),
+    "Densidad" numeric(23,8),
+    "Descripcion" varchar(1000),
+    "NombreMarca" varchar(300),
+    "EpigrafeProducto" varchar(10),
+    "CategoriaProductoVitivinicola" varchar(10),
+    "CodigoZonaVitivinicola" varchar(10),
+    "InfoExtraVitivinicola" varchar(600),
+    "CodigoBiocarburante" varchar(10),
+    "PorcentajeBiocarburante" numeric(23,8),
+    "IDPartidaEstadistica" varchar(10),
+    "IDUdMedida" varchar(10),
+    "TienePerdidasExcesos" boolean,
+    "DescAnalisisPerExc" varchar(250),
+    "SeguimientoOrigen" varchar(300),
+    "IDLinea" integer,
+    "IDCabecera" integer,
+    "IDBaseDatos" uuid,
+    "TipoOrigen" varchar(250),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    "IDPaisOrigen" varchar(10),
+    "OtraInformacion" varchar(350),
+    "QExcesoFalta" numeric(23,8),
+    "QRechazada" numeric(23,8),
+    "RazonInsatisfaccion" varchar(10),
+    "RazonInsatisfaccionInfoExtra" varchar(350),
+    "Variedad" varchar(35),
+    "Anada" varchar(35),
+    PRIMARY KEY ("IDDaaLinea")
+);
+
+CREATE TABLE IF NOT EXISTS "tbDaaDetalleTransporte" (
+    "IDDaaDetalleTransporte" uuid NOT NULL,
+    "IDDaa" uuid NOT NULL,
+    "UnidadTransporte" varchar(10),
+    "IdentidadUnidadTransporte" varchar(50),
+    "IdentidadPrecintoComercial" varchar(50),
+    "DescComplementaria" varchar(250),
+    "DescPrecintoComercial" varchar(250),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    "MedioTransporteInterno" varchar(10),
+    "IDPaisTransporteInterno" varchar(10),
+    "ISOPaisTransporteInterno" varchar(5),
+    PRIMARY KEY ("IDDaaDetalleTransporte")
+);
+
+CREATE TABLE IF NOT EXISTS "tbDaaDetalleDocumento" (
+    "IDDaaDetalleDocumento" uuid NOT NULL,
+    "IDDaa" uuid NOT NULL,
+    "Descripcion" varchar(300),
+    "ReferenciaDoc" varchar(100),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    "TipoDocumentoInterno" varchar(25),
+    "NumeroDocumentoInterno" varchar(200),
+    "FechaEmisionInterno" timestamp,
+    "OrganismoEmisorInterno" varchar(50),
+    PRIMARY KEY ("IDDaaDetalleDocumento")
+);
+
+CREATE TABLE IF NOT EXISTS "tbDaaLineaPaquete" (
+    "IDDaaLineaPaquete" uuid NOT NULL,
+    "IDDaaLinea" uuid,
+    "IDTipoEmbalaje" varchar(10),
+    "NumeroBultos" integer,
+    "IdentificadorPrecinto" varchar(80),
+    "InformacionPrecinto" varchar(300),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    PRIMARY KEY ("IDDaaLineaPaquete")
+);
+
+CREATE TABLE IF NOT EXISTS "tbDaaLineaOperacion" (
+    "IDDaaLineaOperacion" uuid NOT NULL,
+    "IDDaaLinea" uuid,
+    "CodigoManipulacionVitivinicola" varchar(10),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    PRIMARY KEY ("IDDaaLineaOperacion")
+);
+
+CREATE TABLE IF NOT EXISTS "tbDaaControlEMCS" (
+    "IDDaaControl" uuid NOT NULL,
+    "IDDaa" uuid NOT NULL,
+    "Fichero" varchar(200),
+    "FicheroProcesado" varchar(200),
+    "MessageIdentifierExpertis" varchar(50),
+    "MessageIdentifierAEAT" varchar(50),
+    "CodigoError" varchar(200),
+    "DescError" varchar(500),
+    "LocalizacionError" varchar(200),
+    "ValorOriginal" varchar(200),
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(75),
+    PRIMARY KEY ("IDDaaControl")
+);
+
+
+-- The sales orders and delivery notes a DAA was made from (CommonClasses frmSelectDaa).
+CREATE TABLE IF NOT EXISTS "tbDaaOrigenes" (
+    "IDDaaOrigen" uuid NOT NULL PRIMARY KEY,
+    "IDDAA" uuid NOT NULL,
+    "IDBaseDatos" uuid,
+    "IDPedido" integer,
+    "IDAlbaran" integer,
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(50)
+);
+
+CREATE TABLE IF NOT EXISTS "tbEMCSBandejaEntrada" (
+    "IDEMCSBandejaEntrada" uuid NOT NULL PRIMARY KEY,
+    "Clave" varchar(100),
+    "Tipo" integer,
+    "TipoRespuesta" varchar(50),
+    "EstadoSolicitud" integer DEFAULT 0,
+    "FechaSolicitud" timestamp,
+    "FicheroEnvio" varchar(300),
+    "FicheroEnvioProcesado" varchar(300),
+    "FicheroRecepcion" varchar(300),
+    "FicheroRecepcionProcesado" varchar(300),
+    "DescError" varchar(500),
+    "IDDAA" uuid,
+    "SYNOLORExpedidor" varchar(25),
+    "SYNOLORDestinatario" varchar(25),
+    "MessageIdentifierAEAT" varchar(50),
+    "MessageIdentifierExpertis" varchar(50),
+    "IDProveedor" varchar(25),
+    "IDDireccion" integer,
+    "FechaCreacionAudi" timestamp,
+    "FechaModificacionAudi" timestamp,
+    "UsuarioAudi" varchar(50)
+);
+
+-- The intra-community e-DA (IE815) as the message takes it: header, consignor, place of dispatch,
+-- consignee, delivery place, offices, guarantee, transport and the document's own data.
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioCabecera" AS
+SELECT c."IDDaa" AS "IDDAA", c."NDaa" AS "NDAA", c."TestEMCS",
+       c."EmisorMensaje" AS "MessageSender", c."NombreEmisorMensaje" AS "NombreSender",
+       COALESCE(c."FechaPreparacion", CURRENT_DATE) AS "DateOfPreparation",
+       to_char(COALESCE(c."HoraPreparacion", now()), 'HH24:MI:SS') AS "TimeOfPreparation",
+       to_char(clock_timestamp(), 'YYYYMMDDHH24MISSMS') AS "MessageIdentifier",
+       COALESCE(c."TipoInformacion", '1') AS "SubmissionMessageType",
+       c."IndicadorPresentacionDiferida" AS "DeferredSubmissionFlag",
+       COALESCE(c."LenguaGruposDatos", 'es') AS "language",
+       c."SYNOLORExpedidor" AS "ConsignorTraderExciseNumber", c."Expedidor" AS "ConsignorTraderName",
+       c."DireccionExpedidor" AS "ConsignorStreetName", c."CodPostalExpedidor" AS "ConsignorPostCode",
+       c."PoblacionExpedidor" AS "ConsignorCity",
+       c."SYNOLORLugarDespacho" AS "ReferenceOfTaxWarehouse", c."LugarDespacho" AS "PlaceOfDispathTraderName",
+       c."DireccionLugarDespacho" AS "PlaceOfDispathStreetName", c."CodPostalLugarDespacho" AS "PlaceOfDispathPostcode",
+       c."PoblacionLugarDespacho" AS "PlaceOfDispathCity",
+       c."SYNOLORDestinatario" AS "ConsigneeTraderid",
+       c."Destinatario" AS "ConsigneeTraderName", c."DireccionDestinatario" AS "ConsigneeStreetName",
+       c."CodPostalDestinatario" AS "ConsigneePostCode", c."PoblacionDestinatario" AS "ConsigneeCity",
+       c."IDCAELugarEntrega" AS "DeliveryPlaceTraderid", c."RazonSocialLugarEntrega" AS "DeliveryPlaceTraderName",
+       c."DireccionLugarEntrega" AS "DeliveryPlaceStreetName", c."CodPostalLugarEntrega" AS "DeliveryPlacePostCode",
+       c."PoblacionLugarEntrega" AS "DeliveryPlaceCity",
+       c."CodigoAduanaImportacion" AS "ReferenceNumberImportOffice", c."CodigoAduanaExportacion" AS "CustomsOfficeReferenceNumber",
+       c."CodigoAduanaDespacho" AS "OfficeReferenceNumber",
+       c."TipoGarante" AS "GuarantorTypeCode",
+       c."NIFResponsableTransporte" AS "TransportArrangerVatNumber", c."ResponsableTransporte" AS "TransportArrangerTraderName",
+       c."DireccionResponableTransporte" AS "TransportArrangerStreetName", c."CodigoPostalResponableTransporte" AS "TransportArrangerPostcode",
+       c."PoblacionResponableTransporte" AS "TransportArrangerCity",
+       c."NIFTransportista" AS "FirstTransporterVatNumber", c."Transportista" AS "FirstTransporterTraderName",
+       c."DireccionTransportista" AS "FirstTransporterStreetName", c."CodigoPostalTransportista" AS "FirstTransporterPostcode",
+       c."PoblacionTransportista" AS "FirstTransporterCity",
+       c."IDModoTransporte" AS "TransportModeCode", c."InfoExtraMedioTransporte" AS "TransportModeComplementaryInformation",
+       c."NDaa" AS "LocalReferenceNumber", c."NumeroDocumento" AS "InvoiceNumber", c."FechaDocumento" AS "InvoiceDate",
+       CASE WHEN c."CodigoAduanaImportacion" IS NULL OR c."CodigoAduanaImportacion" = '' THEN '1' ELSE '2' END AS "OriginTypeCode",
+       c."FechaDespacho" AS "DateOfDispatch", c."HoraDespacho" AS "TimeOfDispatch", c."AutCesionInfAgri",
+       CAST(c."CodigoTipoDestino" AS varchar(10)) AS "DestinationTypeCode", c."DuracionTransporte" AS "JourneyTime",
+       c."OrganizacionTransporte" AS "TransportArrangement",
+       c."DuaImportacion01", c."DuaImportacion02", c."DuaImportacion03", c."DuaImportacion04", c."DuaImportacion05",
+       c."DuaImportacion06", c."DuaImportacion07", c."DuaImportacion08", c."DuaImportacion09",
+       c."AadReferenceCode", c."ArcSecuencia", c."CertificadoElectronico", c."DateAndTimeOfValidationOfEaad"
+  FROM "tbDaaCabecera" c;
+
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioLinea" AS
+SELECT l."IDDaa" AS "IDDAA", l."IDDaaLinea" AS "IDDAALinea", l."NumeroRegistro" AS "BodyRecordUniqueReference",
+       l."CodigoProductoImpuestos" AS "ExciseProductCode", l."CodNC1" AS "CnCode", l."Volumen_litros" AS "Quantity",
+       l."PesoBruto_Kg" AS "GrossWeight", l."PesoNeto_Kg" AS "NetWeight", l."Grado" AS "AlcoholicStrength",
+       l."GradoPlat" AS "DegreePlato", l."MarcaFiscal" AS "FiscalMark", l."MarcaFiscalFlag" AS "FiscalMarkUsedFlag",
+       CAST(NULL AS varchar(100)) AS "DesignationOfOrigin", l."TamanoProductor" AS "SizeOfProducer", l."Densidad" AS "Density",
+       l."Descripcion" AS "CommercialDescription", l."NombreMarca" AS "BrandNameOfProducts", l."EpigrafeProducto",
+       CAST(l."CategoriaProductoVitivinicola" AS varchar(10)) AS "WineProductCategory", l."CodigoZonaVitivinicola" AS "WineGrowingZoneCode",
+       l."IDPaisOrigen" AS "ThirdCountryOfOrigin", l."InfoExtraVitivinicola" AS "OtherInformation",
+       COALESCE(c."LenguaGruposDatos", 'es') AS "language"
+  FROM "tbDaaLinea" l JOIN "tbDaaCabecera" c ON c."IDDaa" = l."IDDaa";
+
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioEmpaquetado" AS
+SELECT p."IDDaaLinea" AS "IDDAALinea", p."IDTipoEmbalaje" AS "KindOfPackages", p."NumeroBultos" AS "NumberOfPackages",
+       p."IdentificadorPrecinto" AS "CommercialSealIdentification", p."InformacionPrecinto" AS "SealInformation",
+       COALESCE(c."LenguaGruposDatos", 'es') AS "language"
+  FROM "tbDaaLineaPaquete" p JOIN "tbDaaLinea" l ON l."IDDaaLinea" = p."IDDaaLinea" JOIN "tbDaaCabecera" c ON c."IDDaa" = l."IDDaa";
+
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioOperacion" AS
+SELECT o."IDDaaLinea" AS "IDDAALinea", o."CodigoManipulacionVitivinicola" AS "WineOperationCode"
+  FROM "tbDaaLineaOperacion" o;
+
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioDocumento" AS
+SELECT d."IDDaa" AS "IDDAA", d."Descripcion" AS "DocumentDescription", d."ReferenciaDoc" AS "ReferenceOfDocument",
+       COALESCE(c."LenguaGruposDatos", 'es') AS "language"
+  FROM "tbDaaDetalleDocumento" d JOIN "tbDaaCabecera" c ON c."IDDaa" = d."IDDaa";
+
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioTransporte" AS
+SELECT t."IDDaa" AS "IDDAA", t."UnidadTransporte" AS "TransportUnitCode", t."IdentidadUnidadTransporte" AS "IdentityOfTransportUnits",
+       t."IdentidadPrecintoComercial" AS "ComercialSealIdentification", t."DescComplementaria" AS "ComplementaryInformation",
+       t."DescPrecintoComercial" AS "SealInformation", COALESCE(c."LenguaGruposDatos", 'es') AS "language"
+  FROM "tbDaaDetalleTransporte" t JOIN "tbDaaCabecera" c ON c."IDDaa" = t."IDDaa";
+
+-- The cancellation of an intra-community e-DA (IE810).
+CREATE OR REPLACE VIEW "vEmcsF3IntracomunitarioCancelacion" AS
+SELECT c."IDDaa" AS "IDDAA", c."NDaa" AS "NDAA", c."TestEMCS",
+       c."EmisorMensaje" AS "MessageSender", c."NombreEmisorMensaje" AS "NombreSender",
+       CURRENT_DATE AS "DateOfPreparation", to_char(now(), 'HH24:MI:SS') AS "TimeOfPreparation",
+       to_char(clock_timestamp(), 'YYYYMMDDHH24MISSMS') AS "MessageIdentifier",
+       c."AadReferenceCode", c."CodigoCancelacion" AS "CancellationReasonCode",
+       c."DescMotivoCancelacion" AS "CancellationReasonComplementaryInformation",
+       COALESCE(c."LenguaGruposDatos", 'es') AS "language",
+       c."UltimoMessageIdentifierCancelacion", c."UltimoFicheroEnviadoCancelacion",
+       c."CertificadoElectronicoCancelacion", c."DateAndTimeOfValidationOfCancellation"
+  FROM "tbDaaCabecera" c;
+
+-- The report of receipt of an intra-community e-DA received (IE818) and of an internal one (IE118).
+CREATE OR REPLACE VIEW "vEmcsF3CertRecepcionIntracomunitarioCabecera" AS
+SELECT c."IDDaa" AS "IDDAA", c."NDaa" AS "NDAA", c."TestEMCS",
+       c."EmisorMensaje" AS "MessageSender", c."NombreEmisorMensaje" AS "NombreSender",
+       CURRENT_DATE AS "DateOfPreparation", to_char(now(), 'HH24:MI:SS') AS "TimeOfPreparation",
+       to_char(clock_timestamp(), 'YYYYMMDDHH24MISSMS') AS "MessageIdentifier",
+       c."AadReferenceCode", c."ArcSecuencia", c."SYNOLORDestinatario", c."SYNOLORDestinatario" AS "ConsigneeTraderid",
+       c."SYNOLORDestinatario" AS "DestinatarioSynolor", c."NIFDestinatario", c."Destinatario",
+       c."DireccionDestinatario", c."CodPostalDestinatario", c."PoblacionDestinatario",
+       COALESCE(c."LenguaGruposDatos", 'es') AS "language"
+  FROM "tbDaaCabecera" c;
+
+CREATE OR REPLACE VIEW "vEmcsCertRecepcionInternoCabecera" AS
+SELECT c."IDDaa" AS "IDDAA", c."NDaa" AS "NDAA", c."TestEMCS",
+       c."NIFDestinatario" AS "NIFDeclarante", c."Destinatario" AS "NombreDeclarante",
+       c."EmisorMensaje", c."NombreEmisorMensaje" AS "NombreEmisor",
+       CURRENT_DATE AS "FechaPreparacion", to_char(now(), 'HH24:MI:SS') AS "HoraPreparacion",
+       to_char(clock_timestamp(), 'YYYYMMDDHH24MISSMS') AS "MessageIdentifier",
+       c."AadReferenceCode", c."ArcSecuencia", c."SYNOLORDestinatario", c."SYNOLORDestinatario" AS "ConsigneeTraderid",
+       c."SYNOLORDestinatario" AS "DestinatarioSynolor", c."NIFDestinatario", c."Destinatario"
+  FROM "tbDaaCabecera" c;

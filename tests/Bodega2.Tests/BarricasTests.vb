@@ -1,0 +1,29 @@
+' 005 Bodega: the barrels (Bodega > Maestros > Barricas), opened from their menu item.
+Partial Public Class BodegaMaestrosTests
+
+    ''' <summary>The barrel shows with its wood and structure and the purchase years to choose from; its description changed is saved.</summary>
+    <Test()> Public Sub BarricasMuestraLaBarricaYLaGuarda()
+        Dim bo As New BdgBarrica
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGBARRICA"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"B005B001"})
+            Application.DoEvents()
+            Assert.AreEqual("Bordelesa 225 l", form.CurrentRow("DescBarrica"))
+            Assert.AreEqual("B005FR", form.CurrentRow("IDMadera"))
+            Assert.AreEqual("B005DUR", form.CurrentRow("IDEstructura"))
+            ' Its Load lists the purchase years, this one among them.
+            Dim años As DataTable = DirectCast(Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboAñoCompra").DataSource, DataTable)
+            CollectionAssert.Contains((From r As DataRow In años.Rows Select CInt(r("Año"))).ToList(), Today.Year)
+
+            form.CurrentRow("DescBarrica") = "Bordelesa 225 l roble francés"
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Bordelesa 225 l roble francés", bo.SelOnPrimaryKey("B005B001").Rows(0)("DescBarrica"))
+        Finally
+            Pantallas.Cerrar()
+            Dim dt As DataTable = bo.SelOnPrimaryKey("B005B001")
+            dt.Rows(0)("DescBarrica") = "Bordelesa 225 l"
+            bo.Update(dt)
+        End Try
+    End Sub
+
+End Class

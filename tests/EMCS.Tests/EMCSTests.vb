@@ -1,0 +1,177 @@
+Imports AeatEmcs
+Imports Ie815 = Cyrinex.Expertis.Business.EMCS.IE815_DAA_Intra
+Imports Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra
+
+' 071 EMCS: an intra-community e-DA prepared from the document (IE815), sent to the agency's
+' stand-in as the EMCS screens send it (the proxy, the address of the settings), its reply kept on
+' the document (ARC) and in the control records; the refusal of a local reference already sent;
+' the cancellation (IE810) and the refusal of a second one; the names of the message files.
+<TestFixture()> Public Class EMCSTests
+
+    Private mAgencia As Agencia
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+        mAgencia = New Agencia()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        If Not mAgencia Is Nothing Then mAgencia.Dispose()
+        ShellSession.Close()
+    End Sub
+
+    Private Shared Function NuevoDAA(ByVal ndaa As String) As Guid
+        Return Agencia.NuevoDAA(ndaa)
+    End Function
+
+    Private Shared Function Cabecera(ByVal id As Guid) As DataRow
+        Return New BdgDAACabecera().SelOnPrimaryKey(id).Rows(0)
+    End Function
+
+    Private Shared Function Controles(ByVal id As Guid) As DataTable
+        Return New BdgDAAControlEMCS().Filter(New FilterItem("IDDaa", id))
+    End Function
+
+    ' As the screens send an e-DA: prepare it (file, control record), call the service at the
+    ' address returned, hand the reply or the refusal to the result's treatment.
+    Private Function EnviarDAA(ByVal id As Guid, ByVal ndaa As String) As Cyrinex.Expertis.Business.General.LogProcess
+        Dim prep As BdgDAAControlEMCS.DataDAAIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataEnviosDAA, BdgDAAControlEMCS.DataDAAIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeDAAIntracomunitario, New DataEnviosDAA(id, ndaa))
+        Assert.IsTrue(IO.File.Exists(prep.RutaFicheroProcesado), "El mensaje se graba antes de enviarse")
+        Dim servicio As New Ie815.Ie815V32Service
+        servicio.Url = prep.UrlServicio
+        Dim rechazo As Ie815.CD704AType = Nothing
+        Dim respuesta As Ie815.CD801AType = servicio.Ie815V32(prep.IE815, rechazo)
+        Dim tratar As New BdgDAAControlEMCS.DataTratarResultadoIE815(id, ndaa, respuesta, rechazo, prep.RutaFicheroProcesado)
+        tratar.MessageIdentifierExpertis = prep.MessageIdentifier
+        Return ExpertisApp.ExecuteTask(Of BdgDAAControlEMCS.DataTratarResultadoIE815, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf BdgDAAControlEMCS.TratarResultadoIE815, tratar)
+    End Function
+
+    Private Function CancelarDAA(ByVal id As Guid, ByVal ndaa As String) As Cyrinex.Expertis.Business.General.LogProcess
+        Dim prep As BdgDAAControlEMCS.DataDAACancelIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataEnviosDAA, BdgDAAControlEMCS.DataDAACancelIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeCancelacionDAAIntracomunitario, New DataEnviosDAA(id, ndaa))
+        Dim servicio As New Ie810.Ie810V32Service
+        servicio.Url = prep.UrlServicio
+        Dim rechazo As Ie810.CD704AType = Nothing
+        Dim respuesta As Ie810.CD810AType1 = servicio.Ie810V32(prep.IE810, rechazo)
+        Dim tratar As New BdgDAAControlEMCS.DataTratarResultadoIE810(id, ndaa, respuesta, rechazo, prep.RutaFicheroProcesado)
+        tratar.MessageIdentifierExpertis = prep.MessageIdentifier
+        Return ExpertisApp.ExecuteTask(Of BdgDAAControlEMCS.DataTratarResultadoIE810, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf BdgDAAControlEMCS.TratarResultadoIE810, tratar)
+    End Function
+
+    <Test()> Public Sub UnDAAIntracomunitarioEnviadoGuardaElARCQueLeDaLaAgencia()
+        Dim id As Guid = NuevoDAA("DAA071-T1")
+        EnviarDAA(id, "DAA071-T1")
+
+        Dim cab As DataRow = Cabecera(id)
+        Dim arc As String = cab("AadReferenceCode") & String.Empty
+        Assert.AreEqual(21, arc.Length, "ARC de la agencia")
+        Assert.IsTrue(mAgencia.Servidor.Documentos.ContainsKey(arc))
+        Assert.AreEqual("DAA071-T1", mAgencia.Servidor.Documentos(arc).ReferenciaLocal)
+        Assert.AreEqual("ES00000000071E", mAgencia.Servidor.Documentos(arc).Expedidor)
+        StringAssert.StartsWith("eDAAF3-DAA071-T1-", cab("UltimoFicheroEnviado") & String.Empty)
+        ' The generated message, the answer received and its check are recorded, none an error.
+        Dim ctrl As DataTable = Controles(id)
+        Assert.AreEqual(3, ctrl.Rows.Count)
+        Assert.AreEqual(0, ctrl.Select("CodigoError <> '0'").Length)
+        Assert.AreEqual(1, ctrl.Select("DescError LIKE 'Fichero de Respuesta Correcto*'").Length)
+    End Sub
+
+    <Test()> Public Sub LaAgenciaRechazaUnaReferenciaLocalYaPresentadaYQuedaElError()
+        Dim id As Guid = NuevoDAA("DAA071-T2")
+        EnviarDAA(id, "DAA071-T2")
+        Dim arc As String = Cabecera(id)("AadReferenceCode") & String.Empty
+
+        Dim log As Cyrinex.Expertis.Business.General.LogProcess = EnviarDAA(id, "DAA071-T2")
+        Assert.IsTrue(log.Errors.Length > 0)
+        StringAssert.Contains("errores en el Envío del DAA Intracomunitario", log.Errors(log.Errors.Length - 1).MessageError)
+        Dim errores As DataRow() = Controles(id).Select("DescError LIKE '*ya presentó*'")
+        Assert.AreEqual(1, errores.Length)
+        Assert.AreEqual("EaadDraft/LocalReferenceNumber", errores(0)("LocalizacionError"))
+        ' The document keeps the reference code of its first, accepted send.
+        Assert.AreEqual(arc, Cabecera(id)("AadReferenceCode"))
+        Assert.AreEqual(1, mAgencia.Servidor.Documentos.Values.Where(Function(d) d.ReferenciaLocal = "DAA071-T2").Count)
+    End Sub
+
+    <Test()> Public Sub LaAnulacionQuedaRegistradaYUnaSegundaLaRechazaLaAgencia()
+        Dim id As Guid = NuevoDAA("DAA071-T3")
+        EnviarDAA(id, "DAA071-T3")
+        Dim cab As New BdgDAACabecera
+        Dim dt As DataTable = cab.SelOnPrimaryKey(id)
+        Dim arc As String = dt.Rows(0)("AadReferenceCode")
+        dt.Rows(0)("CodigoCancelacion") = "1"
+        dt.Rows(0)("DescMotivoCancelacion") = "Pedido anulado por el cliente"
+        cab.Update(dt)
+
+        CancelarDAA(id, "DAA071-T3")
+        Assert.AreEqual(EstadoDocumento.Cancelado, mAgencia.Servidor.Documentos(arc).Estado)
+        Assert.AreEqual("1", mAgencia.Servidor.Documentos(arc).MotivoCancelacion)
+        Dim anulado As DataRow = Cabecera(id)
+        Assert.AreEqual("CSVC" & arc, anulado("CertificadoElectronicoCancelacion"))
+        StringAssert.StartsWith("eDAAF3-DAA071-T3-CANCEL-", anulado("UltimoFicheroEnviadoCancelacion") & String.Empty)
+
+        Dim log As Cyrinex.Expertis.Business.General.LogProcess = CancelarDAA(id, "DAA071-T3")
+        StringAssert.Contains("Cancelación del DAA Intracomunitario", log.Errors(log.Errors.Length - 1).MessageError)
+        Assert.AreEqual(1, Controles(id).Select("DescError LIKE '*no está en un estado que permita*'").Length)
+    End Sub
+
+    <Test()> Public Sub UnDAAQueNoCumpleLosDatosObligatoriosNoSePrepara()
+        Dim id As Guid = NuevoDAA("DAA071-T4")
+        Dim cab As New BdgDAACabecera
+        Dim dt As DataTable = cab.SelOnPrimaryKey(id)
+        dt.Rows(0)("DuracionTransporte") = DBNull.Value
+        cab.Update(dt)
+        Dim ex As Exception = Assert.Catch(Sub() ExpertisApp.ExecuteTask(Of DataEnviosDAA, BdgDAAControlEMCS.DataDAAIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeDAAIntracomunitario, New DataEnviosDAA(id, "DAA071-T4")))
+        StringAssert.Contains("Duración del Transporte", ex.Message)
+        Assert.AreEqual(0, Controles(id).Rows.Count)
+    End Sub
+
+    <Test()> Public Sub LosFicherosSeNombranPorSuTipoYElNumeroDelDAA()
+        Dim datos As New EMCSGeneral.DataGetNombreFichero(enumEMCSGrabarAduanetTipoFichero.CancelDAAIntra, False, "", "20261201120000000")
+        datos.NDAA = "D1"
+        Dim res As EMCSGeneral.DataGetNombreFicheroResult = ExpertisApp.ExecuteTask(Of EMCSGeneral.DataGetNombreFichero, EMCSGeneral.DataGetNombreFicheroResult)(AddressOf EMCSGeneral.GetNombreFichero, datos)
+        Assert.AreEqual("eDAAF3-D1-CANCEL-20261201120000000.xml", res.NombreFichero)
+
+        ' An agency's answer is named after the file sent, with the error mark when it refuses.
+        Dim resp As New EMCSGeneral.DataGetNombreFichero(enumEMCSGrabarAduanetTipoFichero.DAAIntra, True, "eDAAF3-D1-X.xml", "X")
+        resp.AEATError = True
+        res = ExpertisApp.ExecuteTask(Of EMCSGeneral.DataGetNombreFichero, EMCSGeneral.DataGetNombreFicheroResult)(AddressOf EMCSGeneral.GetNombreFichero, resp)
+        Assert.AreEqual("eDAAF3-D1-X_RESPUESTA_ERROR.xml", res.NombreFichero)
+    End Sub
+
+    ' The consignee's report of receipt (IE818) of an e-DA the agency registered: it keeps the
+    ' receipt on the document (date, conclusion, the line's shortage) and the agency closes the
+    ' movement; a second report of the same e-DA is refused.
+    <Test()> Public Sub ElCertificadoDeRecepcionCierraElDAAYGuardaLaRecepcion()
+        Dim id As Guid = NuevoDAA("DAA071-T5")
+        EnviarDAA(id, "DAA071-T5")
+        Dim arc As String = Cabecera(id)("AadReferenceCode") & String.Empty
+        Dim lineas As DataTable = New BdgDAALinea().Filter(New FilterItem("IDDaa", id))
+        lineas.Columns.Add("IndicadorExcesoDefecto", GetType(Integer))
+        lineas.Rows(0)("IndicadorExcesoDefecto") = CInt(enumEMCSIndicadorExcesoDefecto.Defecto)
+        lineas.Rows(0)("QExcesoFalta") = 5
+        lineas.Rows(0)("RazonInsatisfaccion") = "1"
+        Dim datos As New DataCertificadoRecepcionMercancias(id, New Date(2026, 12, 4), "2", "Faltan cinco litros", Nothing, lineas)
+
+        CertificarRecepcion(datos)
+        Assert.AreEqual(EstadoDocumento.Recibido, mAgencia.Servidor.Documentos(arc).Estado)
+        Assert.AreEqual("2", mAgencia.Servidor.Documentos(arc).ConclusionRecepcion)
+        Dim cab As DataRow = Cabecera(id)
+        Assert.AreEqual(New Date(2026, 12, 4), CDate(cab("FechaRecepcion")))
+        Assert.AreEqual("2", cab("ResultadoRecepcion"))
+        Assert.AreEqual(-5, CDbl(New BdgDAALinea().Filter(New FilterItem("IDDaa", id)).Rows(0)("QExcesoFalta")))
+
+        CertificarRecepcion(datos)
+        Assert.AreEqual(1, Controles(id).Select("DescError LIKE '*no está en un estado que permita el certificado*'").Length)
+    End Sub
+
+    Private Function CertificarRecepcion(ByVal datos As DataCertificadoRecepcionMercancias) As Cyrinex.Expertis.Business.General.LogProcess
+        Dim prep As BdgDAAControlEMCS.DataCertificadoRecepcionMercanciasIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataCertificadoRecepcionMercancias, BdgDAAControlEMCS.DataCertificadoRecepcionMercanciasIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeCertificadoRecepcionMercanciasIntracomunitario, datos)
+        Dim servicio As New Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra.Ie818V32Service
+        servicio.Url = prep.UrlServicio
+        Dim rechazo As Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra.CD704AType = Nothing
+        Dim respuesta As Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra.CD818AType1 = servicio.Ie818V32(prep.IE818, rechazo)
+        Dim tratar As New BdgDAAControlEMCS.DataTratarResultadoIE818(datos.IDDAA, respuesta, rechazo, datos, prep.RutaFicheroProcesado)
+        tratar.MessageIdentifierExpertis = prep.MessageIdentifier
+        Return ExpertisApp.ExecuteTask(Of BdgDAAControlEMCS.DataTratarResultadoIE818, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf BdgDAAControlEMCS.TratarResultadoIE818, tratar)
+    End Function
+
+End Class

@@ -1,0 +1,92 @@
+Imports Cyrinex.Expertis.Engine.UI
+
+' 025 EMCS screens opened from their menu items (Impuestos especiales > EMCS): the DAA maintenance
+' (BDGDAA) shows the seeded e-DA with its line and saves a change through its business object; the
+' EMCS code maintenance (MCODIGOSEMCS) shows the codes of its list and saves a new one.
+<TestFixture()> Public Class PantallasEMCSTests
+
+    Private mAgencia As Agencia
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+        mAgencia = New Agencia(True)
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        If Not mAgencia Is Nothing Then mAgencia.Dispose()
+        ShellSession.Close()
+    End Sub
+
+    ' The screen's actions send the e-DA shown (signed with the user's certificate) and then its
+    ' cancellation; the agency registers both and the screen shows the reference code it gave.
+    <Test()> Public Sub BdgMntoDAASEnviaElDAAIntracomunitarioYDespuesSuAnulacion()
+        Dim id As Guid = Agencia.NuevoDAA("DAA025-T1")
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {id}))
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Enviar DAA Intracomunitario", Function(f, t) System.Windows.Forms.DialogResult.OK)
+            Assert.AreEqual(0, textos.Count, String.Join(" | ", textos))
+            Dim arc As String = form.CurrentRow("AadReferenceCode") & String.Empty
+            Assert.IsTrue(mAgencia.Servidor.Documentos.ContainsKey(arc), "ARC de la agencia en pantalla: " & arc)
+
+            form.CurrentRow("CodigoCancelacion") = "2"
+            textos = Pantallas.Accion(form, "Enviar Cancelación DAA Intracomunitario", Function(f, t) System.Windows.Forms.DialogResult.OK)
+            Assert.AreEqual(0, textos.Count, String.Join(" | ", textos))
+            Assert.AreEqual(AeatEmcs.EstadoDocumento.Cancelado, mAgencia.Servidor.Documentos(arc).Estado)
+            Assert.AreEqual("2", mAgencia.Servidor.Documentos(arc).MotivoCancelacion)
+            StringAssert.StartsWith("CSVC", form.CurrentRow("CertificadoElectronicoCancelacion") & String.Empty)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub BdgMntoDAASMuestraElDAAConSusLineasYGuardaUnCambio()
+        Dim id As New Guid("e7100000-0000-0000-0000-000000000001")
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
+        Dim cab As New BdgDAACabecera
+        Dim anterior As String = cab.SelOnPrimaryKey(id).Rows(0)("Destinatario")
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {id}))
+            System.Windows.Forms.Application.DoEvents()
+            Assert.AreEqual("DAA071-1", Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "txtNDAA").Text)
+            CollectionAssert.Contains(Pantallas.Columna(Pantallas.Control(Of Grid)(form, "GrdDaaLineas"), "NumeroRegistro"), "1")
+            ' An intra-community e-DA shows its intra-community data, not the internal one.
+            Assert.IsTrue(Pantallas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "TabsDAAs").TabPages("tbCEE").TabVisible)
+            Assert.IsFalse(Pantallas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "TabsDAAs").TabPages("tbInterno").TabVisible)
+
+            form.CurrentRow("Destinatario") = "Caves de Bordeaux SARL"
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Caves de Bordeaux SARL", cab.SelOnPrimaryKey(id).Rows(0)("Destinatario"))
+        Finally
+            Dim dt As DataTable = cab.SelOnPrimaryKey(id)
+            dt.Rows(0)("Destinatario") = anterior
+            cab.Update(dt)
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub MntoCodigosEMCSMuestraSusCodigosYGuardaUnoNuevo()
+        Dim form As GridMnto = DirectCast(Pantallas.Abrir("MCODIGOSEMCS"), GridMnto)
+        Dim codigos As New EMCSCodigos
+        Try
+            CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDCodigo"), "GRIPE")
+            Dim data As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Dim dr As DataRow = data.NewRow()
+            dr("IDCodigo") = "TST025"
+            dr("TipoCodigo") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumTipoCodigoEMCS.CodigoEnfermedad)
+            dr("DescCodigo") = "Código de prueba"
+            data.Rows.Add(dr)
+            form.UpdateData()
+            Dim f As New Filter
+            f.Add(New FilterItem("IDCodigo", "TST025"))
+            Assert.AreEqual("Código de prueba", codigos.Filter(f).Rows(0)("DescCodigo"))
+        Finally
+            Dim f As New Filter
+            f.Add(New FilterItem("IDCodigo", "TST025"))
+            Dim dt As DataTable = codigos.Filter(f)
+            If dt.Rows.Count > 0 Then codigos.Delete(dt)
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,285 @@
+Imports System.Security.Cryptography.X509Certificates
+Imports Cyrinex.Expertis.Application.ERP.SII
+Imports Expertis.Stubs.SII
+Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
+
+' 055 SII: the issued invoices' messages the SII screens' services send (ServiciosSII through the switch
+' ControladorServicio.FacturasEmitidas), to the agencies' stand-in (stubs/SII) at the address of the
+' settings list of the company's agency, with a certificate made at run time: a register of invoices
+' (with an invalid one), a duplicate, a change, a query of the period and a cancellation; and the same
+' register sent to a regional agency (Bizkaia) in its own contract; and the VIES check of a customer's
+' intra-community VAT number (204's mass check of identity documents), answered by the same stand-in.
+<TestFixture()> Public Class EnviosSIITests
+
+    Private agencia As AgenciaSII
+    Private certificado As X509Certificate2
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+        agencia = New AgenciaSII("http://localhost:8084/")
+        agencia.Start()
+        certificado = CertificadoPrueba.Crear("B99999999", "Empresa de pruebas SII")
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        agencia.Stop()
+        ShellSession.Close()
+    End Sub
+
+    Private Shared Function Url() As String
+        Return ExpertisApp.ExecuteTask(Of enumSIIServicios, String)(AddressOf SIIGeneral.GetUrlService, enumSIIServicios.FacturasEmitidas)
+    End Function
+
+    Private Shared Function Registro(ByVal nif As String, ByVal numero As String, Optional ByVal periodo As FE.TipoPeriodoType = FE.TipoPeriodoType.Item03) As FE.LRfacturasEmitidasType
+        Dim r As New FE.LRfacturasEmitidasType()
+        r.PeriodoLiquidacion = New FE.RegistroSiiPeriodoLiquidacion()
+        r.PeriodoLiquidacion.Ejercicio = "2026"
+        r.PeriodoLiquidacion.Periodo = periodo
+        r.IDFactura = New FE.IDFacturaExpedidaType()
+        r.IDFactura.IDEmisorFactura = New FE.IDFacturaExpedidaTypeIDEmisorFactura()
+        r.IDFactura.IDEmisorFactura.NIF = nif
+        r.IDFactura.NumSerieFacturaEmisor = numero
+        r.IDFactura.FechaExpedicionFacturaEmisor = "15-03-2026"
+        r.FacturaExpedida = New FE.FacturaExpedidaType()
+        r.FacturaExpedida.DescripcionOperacion = "Venta de mercaderías"
+        r.FacturaExpedida.ImporteTotal = "121.00"
+        Return r
+    End Function
+
+    Private Shared Function Mensaje(ByVal tipo As FE.ClaveTipoComunicacionType, ByVal ParamArray registros() As FE.LRfacturasEmitidasType) As FE.SuministroLRFacturasEmitidas
+        Dim m As New FE.SuministroLRFacturasEmitidas()
+        m.Cabecera = New FE.CabeceraSii()
+        m.Cabecera.Titular = New FE.PersonaFisicaJuridicaESType()
+        m.Cabecera.Titular.NIF = "B99999999"
+        m.Cabecera.Titular.NombreRazon = "Empresa de pruebas SII"
+        m.Cabecera.TipoComunicacion = tipo
+        m.RegistroLRFacturasEmitidas = registros
+        Return m
+    End Function
+
+    Private Function Enviar(ByVal m As FE.SuministroLRFacturasEmitidas) As FE.RespuestaLRFEmitidasType
+        Dim c As New ControladorServicio.FacturasEmitidas()
+        Dim respuesta As Object = c.SuministroLRFacturasEmitidas(Url(), certificado, c.ConvertirSuministroFE(m))
+        Return DirectCast(c.ConvertirRespuesta(respuesta, GetType(FE.RespuestaLRFEmitidasType)), FE.RespuestaLRFEmitidasType)
+    End Function
+
+    Private Function Consultar() As FE.RespuestaConsultaLRFacturasEmitidasType
+        Dim q As New FE.LRConsultaEmitidasType()
+        q.Cabecera = New FE.CabeceraConsultaSii()
+        q.Cabecera.Titular = New FE.PersonaFisicaJuridicaUnicaESType()
+        q.Cabecera.Titular.NIF = "B99999999"
+        q.Cabecera.Titular.NombreRazon = "Empresa de pruebas SII"
+        q.FiltroConsulta = New FE.LRFiltroEmitidasType()
+        q.FiltroConsulta.PeriodoLiquidacion = New FE.RegistroSiiPeriodoLiquidacion()
+        q.FiltroConsulta.PeriodoLiquidacion.Ejercicio = "2026"
+        q.FiltroConsulta.PeriodoLiquidacion.Periodo = FE.TipoPeriodoType.Item03
+        Dim c As New ControladorServicio.FacturasEmitidas()
+        Dim respuesta As Object = c.ConsultaLRFacturasEmitidas(Url(), certificado, c.ConvertirConsultaFE(q))
+        Return DirectCast(c.ConvertirRespuesta(respuesta, GetType(FE.RespuestaConsultaLRFacturasEmitidasType)), FE.RespuestaConsultaLRFacturasEmitidasType)
+    End Function
+
+    ''' <summary>Takes a sending made by a test out of the database (its lines' details, its lines and itself).</summary>
+    Private Shared Sub BorrarEnvio(ByVal envio As Guid)
+        Dim lineas As New SIIControlEnvioLinea
+        Dim dtLineas As DataTable = lineas.Filter(New FilterItem("IDSIIControlEnvio", envio))
+        For Each l As DataRow In dtLineas.Rows
+            Dim detalle As New SIIControlEnvioLineaDetalle
+            detalle.Delete(detalle.Filter(New FilterItem("IDSIIControlEnvioLinea", l("IDSIIControlEnvioLinea"))))
+        Next
+        lineas.Delete(dtLineas)
+        Dim ce As New SIIControlEnvio
+        ce.Delete(ce.SelOnPrimaryKey(envio))
+    End Sub
+
+    Private Shared Sub Hacienda(ByVal valor As Integer)
+        Dim p As New SIIParametro
+        Dim dt As DataTable = p.SelOnPrimaryKey("SIIHACIEN")
+        dt.Rows(0)("Valor") = CStr(valor)
+        p.Update(dt)
+    End Sub
+
+    <Test()> Public Sub LasFacturasSeRegistranSeRechazanLasInvalidasYLasDuplicadasSeConsultanYSeAnulan()
+        ' A register of two invoices, one without a valid NIF: the agency keeps the good one.
+        Dim r As FE.RespuestaLRFEmitidasType = Enviar(Mensaje(FE.ClaveTipoComunicacionType.A0, Registro("B12345678", "FV-55/1"), Registro("B1", "FV-55/2")))
+        Assert.AreEqual(FE.EstadoEnvioType.ParcialmenteCorrecto, r.EstadoEnvio)
+        StringAssert.StartsWith("SIISTANDIN", r.CSV)
+        Assert.AreEqual("FV-55/1", r.RespuestaLinea(0).IDFactura.NumSerieFacturaEmisor)
+        Assert.AreEqual(FE.EstadoRegistroType.Correcto, r.RespuestaLinea(0).EstadoRegistro)
+        Assert.AreEqual(FE.EstadoRegistroType.Incorrecto, r.RespuestaLinea(1).EstadoRegistro)
+        Assert.AreEqual(CStr(AgenciaSII.ErrorValorIncorrecto), r.RespuestaLinea(1).CodigoErrorRegistro)
+
+        ' The same invoice again is a duplicate; as a change (A1) it is taken.
+        r = Enviar(Mensaje(FE.ClaveTipoComunicacionType.A0, Registro("B12345678", "FV-55/1")))
+        Assert.AreEqual(FE.EstadoEnvioType.Incorrecto, r.EstadoEnvio)
+        Assert.AreEqual(CStr(AgenciaSII.ErrorDuplicado), r.RespuestaLinea(0).CodigoErrorRegistro)
+        r = Enviar(Mensaje(FE.ClaveTipoComunicacionType.A1, Registro("B12345678", "FV-55/1"), Registro("B12345678", "FV-55/9")))
+        Assert.AreEqual(FE.EstadoRegistroType.Correcto, r.RespuestaLinea(0).EstadoRegistro)
+        Assert.AreEqual(CStr(AgenciaSII.ErrorNoExiste), r.RespuestaLinea(1).CodigoErrorRegistro)
+
+        ' The query of the period answers the invoice held.
+        Dim q As FE.RespuestaConsultaLRFacturasEmitidasType = Consultar()
+        Assert.AreEqual(FE.ResultadoConsultaType.ConDatos, q.ResultadoConsulta)
+        Assert.AreEqual(1, q.RegistroRespuestaConsultaLRFacturasEmitidas.Length)
+        Assert.AreEqual("FV-55/1", q.RegistroRespuestaConsultaLRFacturasEmitidas(0).IDFactura.NumSerieFacturaEmisor)
+
+        ' Its cancellation deletes it: the period has nothing left.
+        Dim baja As New FE.BajaLRFacturasEmitidas()
+        baja.Cabecera = New FE.CabeceraSiiBaja()
+        baja.Cabecera.Titular = New FE.PersonaFisicaJuridicaESType()
+        baja.Cabecera.Titular.NIF = "B99999999"
+        baja.Cabecera.Titular.NombreRazon = "Empresa de pruebas SII"
+        Dim b As New FE.LRBajaExpedidasType()
+        b.PeriodoLiquidacion = Registro("B12345678", "FV-55/1").PeriodoLiquidacion
+        b.IDFactura = New FE.IDFacturaExpedidaBCType()
+        b.IDFactura.IDEmisorFactura = New FE.IDFacturaExpedidaBCTypeIDEmisorFactura()
+        b.IDFactura.IDEmisorFactura.NIF = "B12345678"
+        b.IDFactura.NumSerieFacturaEmisor = "FV-55/1"
+        b.IDFactura.FechaExpedicionFacturaEmisor = "15-03-2026"
+        baja.RegistroLRBajaExpedidas = {b}
+        Dim c As New ControladorServicio.FacturasEmitidas()
+        Dim rb As FE.RespuestaLRBajaFEmitidasType = DirectCast(c.ConvertirRespuesta(c.AnulacionLRFacturasEmitidas(Url(), certificado, c.ConvertirAnulacionFE(baja)), GetType(FE.RespuestaLRBajaFEmitidasType)), FE.RespuestaLRBajaFEmitidasType)
+        Assert.AreEqual(FE.EstadoEnvioType.Correcto, rb.EstadoEnvio)
+        Assert.AreEqual(FE.ResultadoConsultaType.SinDatos, Consultar().ResultadoConsulta)
+    End Sub
+
+    <Test()> Public Sub UnaEmpresaDeBizkaiaEnviaSusFacturasASuHaciendaEnSuContrato()
+        Hacienda(enumSIIHacienda.Bizkaia)
+        Try
+            Dim r As FE.RespuestaLRFEmitidasType = Enviar(Mensaje(FE.ClaveTipoComunicacionType.A0, Registro("B48000001", "FVB-1")))
+            Assert.AreEqual(FE.EstadoEnvioType.Correcto, r.EstadoEnvio)
+            Assert.AreEqual("FVB-1", r.RespuestaLinea(0).IDFactura.NumSerieFacturaEmisor)
+            ' Bizkaia's book holds it, the state agency's doesn't.
+            Assert.AreEqual(1, agencia.Registros(GetType(FE.bizkaia.siiService).Namespace).Count)
+            Assert.AreEqual(0, agencia.Registros(GetType(FE.siiService).Namespace).Where(Function(x) x.Clave.Contains("FVB-1")).Count)
+        Finally
+            Hacienda(enumSIIHacienda.Estatal)
+        End Try
+    End Sub
+
+    <Test()> Public Sub ElNIFIntracomunitarioDelClienteSeCompruebaEnElVIES()
+        ' The VIES address is a setting of 204 (its default is the EU's); here it names the stand-in.
+        Dim ajustes As System.Configuration.ApplicationSettingsBase = DirectCast(Type.GetType("Cyrinex.Expertis.Business.ActualizacionesDirectas.My.MySettings, Expertis.Business.ActualizacionesDirectas", True).GetProperty("Default").GetValue(Nothing, Nothing), System.Configuration.ApplicationSettingsBase)
+        Dim anterior As Object = ajustes("Expertis_Business_ActualizacionesDirectas_Servicio_VIES_checkVatService")
+        ajustes("Expertis_Business_ActualizacionesDirectas_Servicio_VIES_checkVatService") = "http://localhost:8084/vies/checkVatService"
+        Try
+            Dim datos As New Cyrinex.Expertis.Business.ActualizacionesDirectas.ValidacionDocumentoIdentificativo.DataValidacionDocumentoIdentificativoMasivo(
+                "tbMaestroCliente", "IDCliente", New Object() {"C055VIES", "C055VIES2"}, FilterType.String)
+            Dim log As Cyrinex.Expertis.Business.General.LogProcess = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.ActualizacionesDirectas.ValidacionDocumentoIdentificativo.DataValidacionDocumentoIdentificativoMasivo, Cyrinex.Expertis.Business.General.LogProcess)(
+                AddressOf Cyrinex.Expertis.Business.ActualizacionesDirectas.ValidacionDocumentoIdentificativo.ValidacionDocumentoIdentificativoMasivo, datos)
+            CollectionAssert.AreEqual(New Object() {"C055VIES"}, log.CreatedElements.Select(Function(c) c.IDElement).ToArray())
+            Assert.AreEqual("C055VIES2", log.Errors.Single().Elements)
+            StringAssert.Contains("no figura en el VIES", log.Errors.Single().MessageError)
+        Finally
+            ajustes("Expertis_Business_ActualizacionesDirectas_Servicio_VIES_checkVatService") = anterior
+        End Try
+    End Sub
+
+    <Test()> Public Sub ElBienDeInversionSePreparaSeEnviaYSuRespuestaQuedaRegistrada()
+        ' The investment goods' register as the screen's "Altas Bienes Inversión" runs it (ServiciosSII
+        ' .SuministroBienesInversion: there the certificate is chosen from the user's store, which Mono
+        ' can't validate for a certificate made here): the message of the good from its invoice, the
+        ' sending through the switch, and the answer kept with the sending.
+        Dim preparado As DataSuministroBienesInversionResult = ExpertisApp.ExecuteTask(Of DataSuministroBienesInversion, DataSuministroBienesInversionResult)(
+            AddressOf SIIControlEnvio.PrepararMensajeBienesInversion, New DataSuministroBienesInversion(enumSIITipoOperacion.Alta, {"55001"}))
+        Dim registro As BienesInversion.LRBienesInversionType = preparado.BienesInv.RegistroLRBienesInversion.Single()
+        Assert.AreEqual("P-BI1", registro.IDFactura.NumSerieFacturaEmisor)
+        Assert.AreEqual("A00000000", preparado.BienesInv.Cabecera.Titular.NIF)
+
+        Dim c As New ControladorServicio.BienesInversion()
+        Dim respuesta As Object = c.SuministroLRBienesInversion(preparado.UrlServicio, certificado, c.ConvertirSuministroBienes(preparado.BienesInv))
+        Dim convertida As BienesInversion.RespuestaLRBienesInversionType = DirectCast(c.ConvertirRespuesta(respuesta, GetType(BienesInversion.RespuestaLRBienesInversionType)), BienesInversion.RespuestaLRBienesInversionType)
+        Assert.AreEqual(BienesInversion.EstadoEnvioType.Correcto, convertida.EstadoEnvio)
+
+        Dim envio As Guid = Guid.NewGuid()
+        Dim ce As New SIIControlEnvio
+        Dim dt As DataTable = ce.AddNew()
+        dt.Rows.Add(envio, Now, CInt(enumSIITipoOperacion.Alta))
+        ce.Update(dt)
+        Try
+            ExpertisApp.ExecuteTask(Of DataTratarRespuestaSuministroBienesInversion, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf SIIControlEnvio.TratarMensajeBienesInversion,
+                New DataTratarRespuestaSuministroBienesInversion(envio, "respuesta.xml", convertida, preparado.BienesInvExpertis))
+            Dim lineas As DataTable = New BE.DataEngine().Filter("vSIIFBICIExpertis", New NumberFilterItem("IDFactura", 55001))
+            Assert.AreEqual(1, lineas.Rows.Count)
+            Assert.AreEqual(CInt(BienesInversion.EstadoRegistroType.Correcto), CInt(lineas.Rows(0)("EstadoRegistro")))
+        Finally
+            BorrarEnvio(envio)
+        End Try
+    End Sub
+
+    <Test()> Public Sub LosCobrosEnMetalicoDelClienteSeEnvianYSuRespuestaQuedaRegistrada()
+        ' The cash collections' register as the screen's action runs it (ServiciosSII.SuministroCobrosMetalico):
+        ' the customer's collections of the year, sent as a record of operations of tax significance.
+        Dim preparado As DataSuministroCobrosMetalicoResult = ExpertisApp.ExecuteTask(Of DataSuministroIdentificadores, DataSuministroCobrosMetalicoResult)(
+            AddressOf SIIControlEnvio.PrepararMensajeCobrosMetalico, New DataSuministroIdentificadores(enumSIITipoOperacion.Alta, {"C131CLI-2026"}))
+        Assert.IsNotNull(preparado.OpTrascenTributaria, If(preparado.Log Is Nothing, "", String.Join(" | ", preparado.Log.Errors.Select(Function(e) e.MessageError))))
+        Dim c As New ControladorServicio.OpTrascendenciaTributaria()
+        Dim respuesta As Object = c.SuministroLRCobrosMetalico(preparado.UrlServicio, certificado, c.ConvertirSuministroOpTrib(preparado.OpTrascenTributaria))
+        Dim convertida As OpTrascendenciaTributaria.RespuestaLRIMetalicoType = DirectCast(c.ConvertirRespuesta(respuesta, GetType(OpTrascendenciaTributaria.RespuestaLRIMetalicoType)), OpTrascendenciaTributaria.RespuestaLRIMetalicoType)
+        Assert.AreEqual(OpTrascendenciaTributaria.EstadoEnvioType.Correcto, convertida.EstadoEnvio)
+
+        Dim envio As Guid = Guid.NewGuid()
+        Dim ce As New SIIControlEnvio
+        Dim dt As DataTable = ce.AddNew()
+        dt.Rows.Add(envio, Now, CInt(enumSIITipoOperacion.Alta))
+        ce.Update(dt)
+        Try
+            ExpertisApp.ExecuteTask(Of DataTratarRespuestaSuministroCobrosMetalico, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf SIIControlEnvio.TratarMensajeCobrosMetalico,
+                New DataTratarRespuestaSuministroCobrosMetalico(envio, "respuesta.xml", convertida, preparado.OpTrascenTributariaExpertis))
+            ' The customer's record of the year is now sent: the screen's default (not accepted yet) no longer lists it.
+            Dim registro As DataTable = New BE.DataEngine().Filter("vSIICICobrosMetalico", New StringFilterItem("ID", "C131CLI-2026"))
+            Assert.AreEqual(1, CInt(registro.Rows(0)("Situacion")))
+        Finally
+            BorrarEnvio(envio)
+        End Try
+    End Sub
+
+    <Test()> Public Sub ElCobroDeUnaFacturaEmitidaSeEnviaYSuRespuestaQuedaRegistrada()
+        ' The collections' register as CICobrosEmitidos's action runs it (ServiciosSII.SuministroCobrosEmitidos):
+        ' the invoice the collection pays, as the company issued it, with the collection's date and amount.
+        Dim preparado As DataSuministroCobrosEmitidosResult = ExpertisApp.ExecuteTask(Of DataSuministroVencimientos, DataSuministroCobrosEmitidosResult)(
+            AddressOf SIIControlEnvio.PrepararMensajeCobrosEmitidos, New DataSuministroVencimientos(enumSIITipoOperacion.Alta, {1310003}))
+        Assert.IsNotNull(preparado.VtosEmitidos, If(preparado.Log Is Nothing, "", String.Join(" | ", preparado.Log.Errors.Select(Function(e) e.MessageError))))
+        Dim registro As CobrosEmitidos.LRCobrosEmitidasType = preparado.VtosEmitidos.RegistroLRCobros.Single()
+        Assert.AreEqual("A00000000", registro.IDFactura.IDEmisorFactura.NIF)
+        Assert.AreEqual(300, Double.Parse(registro.Cobros.Single().Importe, Globalization.CultureInfo.InvariantCulture))
+
+        Dim c As New ControladorServicio.CobrosEmitidos()
+        Dim respuesta As Object = c.SuministroLRCobrosEmitidas(preparado.UrlServicio, certificado, c.ConvertirSuministroCobros(preparado.VtosEmitidos))
+        Dim convertida As CobrosEmitidos.RespuestaLRCobrosEmitidasType = DirectCast(c.ConvertirRespuesta(respuesta, GetType(CobrosEmitidos.RespuestaLRCobrosEmitidasType)), CobrosEmitidos.RespuestaLRCobrosEmitidasType)
+        Assert.AreEqual(CobrosEmitidos.EstadoEnvioType.Correcto, convertida.EstadoEnvio)
+
+        Dim envio As Guid = Guid.NewGuid()
+        Dim ce As New SIIControlEnvio
+        Dim dt As DataTable = ce.AddNew()
+        dt.Rows.Add(envio, Now, CInt(enumSIITipoOperacion.Alta))
+        ce.Update(dt)
+        Try
+            ExpertisApp.ExecuteTask(Of DataTratarRespuestaSuministroCobrosEmitidos, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf SIIControlEnvio.TratarMensajeCobrosEmitidos,
+                New DataTratarRespuestaSuministroCobrosEmitidos(envio, "respuesta.xml", convertida, preparado.VtosExpertis))
+            Dim lineas As DataTable = New BE.DataEngine().Filter("vSIICobrosCIExpertis", New NumberFilterItem("IDCobro", 1310003))
+            Assert.AreEqual(1, lineas.Rows.Count)
+            Assert.AreEqual(CInt(CobrosEmitidos.EstadoRegistroType.Correcto), CInt(lineas.Rows(0)("EstadoRegistro")))
+        Finally
+            BorrarEnvio(envio)
+        End Try
+    End Sub
+
+    <Test()> Public Sub LaConsultaDelPeriodoQuePreparaLaPantallaDevuelveLasFacturasRegistradas()
+        ' The query CIConsultasSII sends (ServiciosSII.ConsultaFacturasEmitidas): the company's header and the
+        ' period asked, answered with the invoices the agency holds of that period.
+        Enviar(Mensaje(FE.ClaveTipoComunicacionType.A0, Registro("B12345678", "FV-55/7", FE.TipoPeriodoType.Item05)))
+        Dim preparado As DataConsultaFacturasEmitidasResult = ExpertisApp.ExecuteTask(Of DataConsultaSII, DataConsultaFacturasEmitidasResult)(
+            AddressOf SIIControlEnvio.PrepararMensajeConsultaFacturasEmitidas, New DataConsultaSII("2026", "05"))
+        Assert.AreEqual("A00000000", preparado.FrasEmitidas.Cabecera.Titular.NIF)
+        Dim c As New ControladorServicio.FacturasEmitidas()
+        Dim respuesta As FE.RespuestaConsultaLRFacturasEmitidasType = DirectCast(c.ConvertirRespuesta(c.ConsultaLRFacturasEmitidas(preparado.UrlServicio, certificado, c.ConvertirConsultaFE(preparado.FrasEmitidas)), GetType(FE.RespuestaConsultaLRFacturasEmitidasType)), FE.RespuestaConsultaLRFacturasEmitidasType)
+        Assert.AreEqual(FE.ResultadoConsultaType.ConDatos, respuesta.ResultadoConsulta)
+        CollectionAssert.Contains(respuesta.RegistroRespuestaConsultaLRFacturasEmitidas.Select(Function(r) r.IDFactura.NumSerieFacturaEmisor).ToList(), "FV-55/7")
+        ' Another period has none of them.
+        preparado = ExpertisApp.ExecuteTask(Of DataConsultaSII, DataConsultaFacturasEmitidasResult)(
+            AddressOf SIIControlEnvio.PrepararMensajeConsultaFacturasEmitidas, New DataConsultaSII("2026", "06"))
+        respuesta = DirectCast(c.ConvertirRespuesta(c.ConsultaLRFacturasEmitidas(preparado.UrlServicio, certificado, c.ConvertirConsultaFE(preparado.FrasEmitidas)), GetType(FE.RespuestaConsultaLRFacturasEmitidasType)), FE.RespuestaConsultaLRFacturasEmitidasType)
+        Assert.AreEqual(FE.ResultadoConsultaType.SinDatos, respuesta.ResultadoConsulta)
+    End Sub
+
+End Class

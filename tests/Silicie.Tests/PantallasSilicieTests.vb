@@ -1,0 +1,147 @@
+' 010 BodegaSilicie: the SILICIE screens (Impuestos especiales > SILICIE) opened from their menu items
+' in the fixture's Shell session: each master's SILICIE codes shown and one saved through the
+' master's own entity, the code lists with the agency's service addresses, and the ledger with its
+' seeded entries and their states.
+<TestFixture()> Public Class PantallasSilicieTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    Private Shared Function Consultar(ByVal [alias] As String) As CIMnto
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir([alias]), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' The screen shows the seeded master row; a SILICIE code typed on it is saved in the master's table
+    ''' (and put back).
+    ''' </summary>
+    Private Shared Sub GuardaCodigo(ByVal [alias] As String, ByVal tabla As String, ByVal clave As String, ByVal valorClave As String, ByVal columna As String, ByVal nuevo As String)
+        Dim form As CIMnto = Consultar([alias])
+        Try
+            Dim dt As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Dim filas() As DataRow = dt.Select(clave & " = '" & valorClave & "'")
+            Assert.AreEqual(1, filas.Length, valorClave & " en " & [alias])
+            Dim anterior As Object = filas(0)(columna)
+            filas(0)(columna) = nuevo
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Dim guardado As DataTable = New DataEngine().Filter(tabla, New StringFilterItem(clave, valorClave))
+            Assert.AreEqual(nuevo, guardado.Rows(0)(columna))
+            filas = DirectCast(form.Grid.DataSource, DataTable).Select(clave & " = '" & valorClave & "'")
+            filas(0)(columna) = anterior
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub AlmacenesSilicieGuardanElSynolor()
+        GuardaCodigo("BDGSILALM", "tbMaestroAlmacen", "IDAlmacen", "S066ALM", "IDCAE", "ES00001V1000Z")
+    End Sub
+
+    <Test()> Public Sub ClientesSilicieGuardanSuTipoDeDocumento()
+        GuardaCodigo("BDGSILCLI", "tbMaestroCliente", "IDCliente", "S066CLI", "TipoDocumentoIdentSilicie", "OTR")
+    End Sub
+
+    <Test()> Public Sub TiposDeAlbaranSilicieGuardanSuJustificante()
+        GuardaCodigo("BDGSILTALB", "tbMaestroTipoAlbaran", "IDTipoAlbaran", "S066TA", "TipoJustificanteSilicie", "J02")
+    End Sub
+
+    <Test()> Public Sub TiposDeArticuloSilicieGuardanSuClave()
+        GuardaCodigo("BDGSILTART", "tbMaestroTipoArticulo", "IDTipo", "S066TP", "ClaveProductoSilicie", "V2")
+    End Sub
+
+    <Test()> Public Sub TiposDeClienteSilicieGuardanSuTipoDeDocumento()
+        GuardaCodigo("BDGSILTCLI", "tbMaestroTipoCliente", "IDTipoCliente", "S066TC", "TipoDocumentoIdentSilicie", "OTR")
+    End Sub
+
+    <Test()> Public Sub TiposDeIvaSilicieGuardanSuRegimen()
+        GuardaCodigo("BDGSILTIVA", "tbMaestroTipoIva", "IDTipoIva", "S066IV", "RegimenSilicie", "R01")
+    End Sub
+
+    <Test()> Public Sub TiposDeMovimientoSilicieGuardanSuDiferenciaDeMenos()
+        GuardaCodigo("BDGSILTMOV", "tbMaestroTipoMovimiento", "IDTipoMovimiento", "9661", "DifMenosSilicie", "D01")
+    End Sub
+
+    <Test()> Public Sub TiposDeOperacionSilicieGuardanSuMovimientoDeMerma()
+        GuardaCodigo("BDGSILTOPE", "tbBdgTipoOperacion", "IDTipoOperacion", "S066OP", "TipoMovimientoMermaSilicie", "A02")
+    End Sub
+
+    <Test()> Public Sub UnidadesDeMedidaSilicieGuardanSuUnidad()
+        GuardaCodigo("BDGSILUDM", "tbMaestroUdMedida", "IDUdMedida", "S066L", "UdMedidaSilicie", "KGM")
+    End Sub
+
+    <Test()> Public Sub TiposDeDocumentoSilicieGuardanSuTipoDeDireccion()
+        GuardaCodigo("BDGSILTDOC", "tbMaestroTipoDocumento", "IDTipoDocumento", "S066TD", "TipoDireccionSilicie", "D1")
+    End Sub
+
+    ''' <summary>The code lists show the agency's service addresses (list LC); an address changed in its grid is saved through the list's lines.</summary>
+    <Test()> Public Sub ListasDeCodigosMuestranLasDireccionesYGuardanUnCambio()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGSILLISTAS"), SimpleMnto)
+        Dim lineas As New BdgSilicieListaCodigosLinea
+        Dim anterior As String = CStr(lineas.SelOnPrimaryKey("LC", "ConsultaExistencias").Rows(0)("DescCodigo"))
+        Try
+            form.GotoRecord("LC", New StringFilterItem("IDLista", "LC"))
+            Application.DoEvents()
+            Assert.AreEqual("LC", form.CurrentRow("IDLista"))
+            Dim codigos As Grid = Pantallas.Control(Of Grid)(form, "grdCodigos")
+            Pantallas.Fila(codigos, "IDCodigo", "ConsultaExistencias")
+            Dim linea As DataRow = DirectCast(codigos.DataSource, DataTable).Select("IDCodigo = 'ConsultaExistencias'")(0)
+            StringAssert.EndsWith("/IESX3V1", CStr(linea("DescCodigo")))
+            linea("DescCodigo") = "http://localhost:18467/silicie/IESX3V1"
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("http://localhost:18467/silicie/IESX3V1", lineas.SelOnPrimaryKey("LC", "ConsultaExistencias").Rows(0)("DescCodigo"))
+        Finally
+            ShellSession.CloseForms()
+            Dim g As DataTable = lineas.SelOnPrimaryKey("LC", "ConsultaExistencias")
+            g.Rows(0)("DescCodigo") = anterior
+            lineas.Update(g)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The SILICIE ledger lists the establishment's pending entries of the default model (the NIF of the
+    ''' company, its warehouses' SYNOLOR) with their state; an observation written on an entry is saved
+    ''' through the entries' entity. The engine's first query on opening runs before the screen has read the
+    ''' company's NIF: its message is answered as a user would (see README).
+    ''' </summary>
+    <Test()> Public Sub LibroSilicieMuestraLosAsientosPendientesYGuardaUnaObservacion()
+        Dim id As New Guid("e0660000-0000-0000-0000-000000000002")
+        Dim bo As New BdgSilicieAsiento
+        Dim form As CIMnto = Nothing
+        Dim mensajes As List(Of String) = Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("BDGSILASIENTO"), CIMnto))
+        CollectionAssert.AreEqual({"Es necesario especificar el NIF."}, mensajes)
+        Try
+            Assert.AreEqual("A00000000", Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "txtNif").Text)
+            Pantallas.Responder(Sub() form.Execute())
+            Dim datos As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Dim filas() As DataRow = datos.Select("NumRefInterno = '0000000002'")
+            Assert.AreEqual(1, filas.Length)
+            Assert.AreEqual(CInt(SilicieEstadoEnvioMvto.NoEnviado), CInt(filas(0)("EstadoEnvio")))
+            filas(0)("Observaciones") = "Revisado en la pantalla"
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Revisado en la pantalla", bo.SelOnPrimaryKey(id).Rows(0)("Observaciones"))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ''' <summary>The query of entries at the agency opens with the company's NIF and the establishment's SYNOLOR chosen.</summary>
+    <Test()> Public Sub ConsultaDeAsientosAbreConElEstablecimiento()
+        Dim form As Form = Pantallas.Abrir("BDGSILCONSASI")
+        Try
+            Assert.AreEqual("A00000000", Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "txtNif").Text)
+            Assert.AreEqual(0, Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboSynolor").SelectedIndex)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class
