@@ -62,7 +62,7 @@ Public Class BdgCIResultAnalisisDetallada
     ''' </summary>
     Private Sub CargarComboBoxs()
         Dim cabecera As New Cyrinex.Expertis.Business.Bodega.BdgAnalisis
-        Dim dTcabecera As DataTable = cabecera.Filter(Nothing, Nothing, Nothing)
+        Dim dTcabecera As DataTable = cabecera.Filter()
 
         If Not dTcabecera Is Nothing AndAlso dTcabecera.Rows.Count > 0 Then
             Dim rows() As DataRow

@@ -145,8 +145,8 @@ Public Class MntoBonosTrabajoSemana
     End Sub
 
     Protected Overridable Sub LoadCombos()
-        LoadComboAno()
         LoadComboSemana()
+        LoadComboAno()
     End Sub
 
     Protected Overridable Sub LoadComboAno()
@@ -295,7 +295,10 @@ Public Class MntoBonosTrabajoSemana
     ''' After showing the message the function returns False by default.
     ''' </summary>
     Protected Overridable Function CheckData() As Boolean
-        If Length(Me.cmbAno.Value) = 0 Then
+        ' With no operator shown yet (the screen opening, its combos filled) there is no sheet to load.
+        If Me.CurrentRow Is Nothing Then
+            Return False
+        ElseIf Length(Me.cmbAno.Value) = 0 Then
             ExpertisApp.GenerateMessage("No se ha seleccionado un año.")
         ElseIf Length(Me.cmbSemana.Value) = 0 Then
             ExpertisApp.GenerateMessage("No se ha seleccionado una semana.")
@@ -323,7 +326,7 @@ Public Class MntoBonosTrabajoSemana
             ' 12.
             filtro.Add("FechaInicio", FilterOperator.GreaterThanOrEqual, Me.fechaInicio, FilterType.String)
             filtro.Add("FechaInicio", FilterOperator.LessThanOrEqual, Me.fechaFin, FilterType.String)
-            filtro.Add("IDOperario", FilterOperator.Equal, Me.CurrentRow("IDOperario"), FilterType.Numeric)
+            filtro.Add("IDOperario", FilterOperator.Equal, Me.CurrentRow("IDOperario"), FilterType.String)
             filtro.Add(New IsNullFilterItem("IDHora", False))
             Dim dtPartesSemana As DataTable = New DataEngine().Filter("vMntoBonosTrabajoSemana", filtro, Nothing, "NObra, CodTrabajo, NTarea, IDLineaModControl", False, False)
             Dim nObra As String = String.Empty
@@ -482,6 +485,8 @@ Public Class MntoBonosTrabajoSemana
         If Me.grdBonos.RootTable.ColumnSets.Count > 0 Then
             Me.grdBonos.RootTable.ColumnSets.Clear()
         End If
+        ' The previous week's columns go with its column sets: they are made again below.
+        Me.grdBonos.RootTable.Columns.Clear()
 
         Me.grdBonos.RootTable.CellLayoutMode = Janus.Windows.GridEX.CellLayoutMode.UseColumnSets
         Me.grdBonos.RootTable.ColumnSetHeaderLines = 2

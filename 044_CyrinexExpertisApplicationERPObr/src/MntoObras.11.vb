@@ -232,7 +232,7 @@ Partial Public Class MntoObras
     'Asociado con el cambio de Radioboton de vistas ONLYREAD y EDICION
     'Cuando desmarca uno, marca todos
     '****************************************************************************
-    Public WithEvents rbtNivelControl, rbtControlObra, rbtPorTrabajosObra, rbtPorNivelTrabajos, rbtPorMultinivelTrabajos, rbtMultinivelControl, rbtPorNivelPrev, rbtPrevObra, rbtPorMultinivelPrev As Cyrinex.Expertis.Engine.UI.RadioButton
+    Public WithEvents rbtNivelControl As Cyrinex.Expertis.Engine.UI.RadioButton
     Protected Overridable Sub TrabajosObraChecked(ByVal sender As Object, ByVal e As EventArgs) Handles rbtPorNivelTrabajos.CheckedChanged, rbtPorTrabajosObra.CheckedChanged, rbtPorMultinivelTrabajos.CheckedChanged
         ' Nothing is synchronised until work items have been loaded for the project.
         Dim blnDatosObra As Boolean = (Not IsNothing(dtTrabajos) AndAlso dtTrabajos.Rows.Count > 0)

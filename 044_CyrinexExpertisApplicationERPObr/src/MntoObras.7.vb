@@ -183,7 +183,7 @@ Partial Public Class MntoObras
     Protected Overridable Sub LoadMonedasInternas()
         ' SELECCION DE MONEDAS
 
-        Dim infMoneda As Lornezo.Business.General.MonedaInfo = ExpertisApp.ExecuteTask(Of DateTime, Lornezo.Business.General.MonedaInfo)(AddressOf Lornezo.Business.General.Moneda.MonedaA, Nothing)
+        Dim infMoneda As Cyrinex.Expertis.Business.General.MonedaInfo = ExpertisApp.ExecuteTask(Of DateTime, Cyrinex.Expertis.Business.General.MonedaInfo)(AddressOf Cyrinex.Expertis.Business.General.Moneda.MonedaA, Nothing)
 
         ' Stores the number of decimals for amounts in currency A. For example, a currency defined
         ' with 2 decimals sets mintRedondeoA to 2.

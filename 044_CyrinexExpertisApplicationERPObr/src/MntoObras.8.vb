@@ -18,7 +18,7 @@ Partial Public Class MntoObras
 
 #Region "Eventos Controles"
 
-    Protected Overridable Sub CopiarObra(ByVal intClase As enumClaseObra)
+    Protected Overridable Sub CopiarObra(Optional ByVal intClase As enumClaseObra = enumClaseObra.Proyecto)
 
         Dim frmCopia As New FrmCopiaObra
         frmCopia.VerContador = True

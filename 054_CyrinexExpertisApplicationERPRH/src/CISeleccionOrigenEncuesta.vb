@@ -250,6 +250,7 @@ Public Class CISeleccionOrigenEncuesta
         ' The standard query is cancelled and the grid is filled here from the configured view
         ' with the range filter built below.
         e.Cancel = True
+        If Length(Grid.ViewName) = 0 Then Exit Sub
         Select Case mOrigenEncuesta
             Case RHEncuesta.infoEncuesta.enumOrigenEncuesta.Cliente
                 ' IDs are compared as strings, so ranges follow text order. For example, "10"

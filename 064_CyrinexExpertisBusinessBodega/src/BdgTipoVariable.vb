@@ -2,4 +2,8 @@
 Public Enum BdgTipoVariable
     PorValor = 0
     PorTexto = 1
+    ' The names the winery screens (005, 007) give a variable by value.
+    Numerica = PorValor
+    Numero = PorValor
+    Numérico = PorValor
 End Enum

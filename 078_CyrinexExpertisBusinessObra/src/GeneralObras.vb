@@ -1235,7 +1235,8 @@ Public Class GeneralObras
         ' The A amounts are the source here. The client amounts are A divided by CambioA,
         ' using the currency as of FechaVencimiento, and B is derived from the client amounts.
         ' ImpIvaA and ImpTotalA are rounded only when the row also has ImpVencimientoA.
-        If data.ContainsKey("ImpVencimientoA") Then
+        ' Only a row in a currency of its own (a due date) has amounts to convert: a labour line has none.
+        If data.ContainsKey("ImpVencimientoA") AndAlso data.ContainsKey("IDMoneda") Then
 
             data("ImpVencimientoA") = xRound(Nz(data("ImpVencimientoA"), 0), monedaA.NDecimalesImporte)
             data("ImpIvaA") = xRound(Nz(data("ImpIvaA"), 0), monedaA.NDecimalesImporte)

@@ -98,7 +98,7 @@ Public Class ObraMODControl
     ''' Billed lines can never be deleted.
     ''' </summary>
     <Task()> Public Shared Sub ComprobarFacturado(ByVal data As DataRow, ByVal services As ServiceProvider)
-        If CBool(data("Facturado")) Then
+        If CBool(Nz(data("Facturado"), False)) Then
             ApplicationService.GenerateError("No se puede borrar esta línea. Está Facturada.")
         End If
     End Sub

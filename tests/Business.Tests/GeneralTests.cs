@@ -69,6 +69,7 @@ namespace Business.Tests
 
             SetParameter("BODEGAS", "1");
             Assert.IsTrue(new ParametroGeneral().GestionBodegas);
+            SetParameter("BODEGAS", "N"); // the suites after this one run with no winery
         }
 
         [Test]

@@ -33,3 +33,6 @@ SELECT standin.seed_program('TPV', 'Transferencias', 'TPVGENTRANS', 'Generar tra
                             'Cyrinex.Expertis.Application.ERP.ControlCaja.CIGenerarTransferencia');
 SELECT standin.seed_program('TPV', 'Transferencias', 'TPVTRANSPEND', 'Transferencias pendientes', 'Expertis.Application.ERP.ControlCaja',
                             'Cyrinex.Expertis.Application.ERP.ControlCaja.CITransferenciasPendientes');
+-- The cash control's movements grid names the cash journal by this entity.
+SELECT standin.seed_entity('ControlCaja', 'tbDiarioCaja', 'Cyrinex.Expertis.Business.Financiero.DiarioCaja',
+                           'Expertis.Business.Financiero', 'DescApunte', '{IDDiarioCaja}', '{FechaApunte,DescApunte,Importe}');

@@ -294,8 +294,9 @@ namespace Janus.Windows.GridEX.EditControls
             CheckValueChanged();
         }
 
-        // A value set that the list doesn't hold is kept as it was set (as the Janus combo keeps its Value), while
-        // the box shows it as text; typing other text drops it.
+        // A value set on a combo with no data source that its list doesn't hold is kept as it was set (as the
+        // Janus combo keeps its Value), while the box shows it as text; typing other text drops it. A combo
+        // bound to a list keeps giving Nothing for such a value, as above.
         object looseValue;
         /// <summary>
         /// The value (ValueMember) of the selected item; Nothing when none is selected, as Janus gives
@@ -305,7 +306,7 @@ namespace Janus.Windows.GridEX.EditControls
         {
             get
             {
-                if (cb.SelectedIndex < 0 && looseValue != null && cb.Text == Convert.ToString(looseValue)) return looseValue;
+                if (cb.SelectedIndex < 0 && looseValue != null && cb.DataSource == null && cb.Text == Convert.ToString(looseValue)) return looseValue;
                 if (cb.SelectedIndex < 0) return cb.DataSource == null && cb.DropDownStyle != ComboBoxStyle.DropDownList && cb.Text.Length > 0 ? cb.Text : null;
                 if (string.IsNullOrEmpty(cb.ValueMember)) return cb.SelectedItem;
                 return cb.SelectedValue ?? DBNull.Value;

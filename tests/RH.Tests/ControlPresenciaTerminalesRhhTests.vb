@@ -1,0 +1,55 @@
+' 021 ControlPresencia: the simple clock terminal opened from its menu item (Recursos humanos >
+' Control de presencia, MNTOCONTROLPRESSEN): an operator identified by PIN clocks in, then by card
+' clocks out, and the records are kept through 069's ControlPresencia. The test clocks a new employee
+' of its own.
+<TestFixture()> Public Class ControlPresenciaTerminalesRhhTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub CerrarSesion()
+        ShellSession.Close()
+    End Sub
+
+    ''' <summary>A new employee with its own PIN and card.</summary>
+    Private Function Empleado(ByRef pin As String, ByRef tarjeta As String) As String
+        Dim id As String = Trabajador()
+        Dim n As String = CStr(Math.Abs(Guid.NewGuid().GetHashCode())).PadLeft(10, "0"c)
+        pin = "9" & n.Substring(0, 3)
+        tarjeta = "849" & n
+        Modificar(New Operario(), id, "PINControl", pin, "TarjetaControl", tarjeta)
+        Return id
+    End Function
+
+    ''' <summary>Opens the terminal, types the code as the reader or the keyboard does and presses Aceptar; the messages shown close by themselves.</summary>
+    Private Sub Fichar(ByVal [alias] As String, ByVal codigo As String)
+        Dim form As Form = Pantallas.Abrir([alias])
+        Try
+            Pantallas.Campo(Of System.Windows.Forms.TextBox)(form, "TxtOperario").Text = codigo
+            Application.DoEvents()
+            Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Object)(form, "BtnAceptar").PerformClick())
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    Private Sub AssertEntrada(ByVal id As String)
+        Dim dt As DataTable = New Presencia().Filter(New StringFilterItem("IDOperario", id))
+        Assert.AreEqual(1, dt.Rows.Count)
+        Assert.IsTrue(CBool(dt.Rows(0)("Entrada")))
+        Assert.AreEqual(Today, CDate(dt.Rows(0)("Fecha")).Date)
+    End Sub
+
+    <Test()> Public Sub ElTerminalSencilloFichaEntradaYLuegoSalida()
+        Dim pin As String = Nothing, tarjeta As String = Nothing
+        Dim id As String = Empleado(pin, tarjeta)
+        Fichar("MNTOCONTROLPRESSEN", pin)
+        AssertEntrada(id)
+        Fichar("MNTOCONTROLPRESSEN", tarjeta)
+        Dim dt As DataTable = New Presencia().Filter(New StringFilterItem("IDOperario", id), "Hora")
+        Assert.AreEqual(2, dt.Rows.Count)
+        Assert.IsFalse(CBool(dt.Rows(1)("Entrada")), "the second record of the day is the exit")
+    End Sub
+
+End Class

@@ -1,0 +1,113 @@
+' 054 RH: the five consultations that did not open from their menu items (Recursos humanos): the
+' seniority of the employees in a period, the operators' shifts of a month, the contracts per
+' disability and sex and per age range worked out by their "Lanzar Cálculo" action, and the choice of
+' the people a survey goes to. One Shell session for the fixture.
+<TestFixture()> Public Class RHConsultasRhhTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub CerrarSesion()
+        ShellSession.Close()
+    End Sub
+
+    ''' <summary>The program of the menu item; a dialog on opening may only be the screen's request for the filter its first query needs.</summary>
+    Private Function AbrirConsulta(ByVal [alias] As String) As CIMnto
+        Dim form As Form = Nothing
+        Dim errores As List(Of String) = Pantallas.Responder(Sub() form = ShellSession.OpenProgram([alias])) _
+                                         .Where(Function(t) t.IndexOf("obligatori", StringComparison.OrdinalIgnoreCase) < 0).ToList()
+        Assert.IsEmpty(errores, String.Join(" | ", errores))
+        Assert.IsTrue(form.Visible)
+        Return DirectCast(form, CIMnto)
+    End Function
+
+    <Test()> Public Sub LaAntiguedadCuentaLosDiasHastaLaBajaYDejaFueraLosContratosAcabadosAntesDelPeriodo()
+        Dim reciente As String = Trabajador()
+        Dim c As Integer = Contrato(reciente, Today.AddDays(-300))
+        Modificar(New RHOperarioContrato(), c, "IDEstado", "BAJA", "FechaBaja", Today.AddDays(-120), "IDTipoBaja", "FIN", "IDCausaBaja", "FINC")
+        Dim antiguo As String = Trabajador()
+        c = Contrato(antiguo, Today.AddDays(-1000))
+        Modificar(New RHOperarioContrato(), c, "IDEstado", "BAJA", "FechaBaja", Today.AddDays(-950), "IDTipoBaja", "FIN", "IDCausaBaja", "FINC")
+
+        Dim form As CIMnto = AbrirConsulta("CIANTIGUEDAD")
+        Try
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim i As Integer = Pantallas.Fila(form.Grid, "IDOperario", reciente)
+            Assert.AreEqual(180, CInt(form.Grid.GetRow(i).Cells("DiasAntiguedad").Value))
+            CollectionAssert.DoesNotContain(Pantallas.Columna(form.Grid, "IDOperario"), antiguo)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub LosTurnosDelMesMuestranElDiaYLasHorasDelOperarioYGuardanElTurnoCambiado()
+        Dim form As CIMnto = AbrirConsulta("CICONTROLTURNOSOPERARIO")
+        Dim dia As Date = #3/11/2024#
+        Try
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboAño").Value = 2024
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboMes").Value = 3
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim fila As Janus.Windows.GridEX.GridEXRow = form.Grid.GetRow(Pantallas.Fila(form.Grid, "IDOperario", "RH01"))
+            Assert.AreEqual("M", CStr(fila.Cells("11").Value))
+            Assert.AreEqual(8, CDbl(fila.Cells("HorasTrabajadas").Value), "the shift M: 5 + 3 hours")
+
+            ' The day's shift chosen in the grid goes into the month's calendar rows; F9 saves them.
+            Dim datos As DataTable = Pantallas.Campo(Of DataTable)(form, "mdtDatos")
+            datos.Select("IDOperario = 'RH01' AND Fecha = #3/11/2024#")(0)("IDTipoTurno") = "N"
+            form.GetType().GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {Keys.F9})
+            Dim f As New Filter
+            f.Add(New StringFilterItem("IDOperario", "RH01"))
+            f.Add(New DateFilterItem("Fecha", dia))
+            Assert.AreEqual("N", New Cyrinex.Expertis.Business.General.CalendarioOperario().Filter(f).Rows(0)("IDTipoTurno"))
+        Finally
+            ShellSession.CloseForms()
+            Dim bo As New Cyrinex.Expertis.Business.General.CalendarioOperario
+            Dim f As New Filter
+            f.Add(New StringFilterItem("IDOperario", "RH01"))
+            f.Add(New DateFilterItem("Fecha", dia))
+            Dim dt As DataTable = bo.Filter(f)
+            dt.Rows(0)("IDTipoTurno") = "M"
+            bo.Update(dt)
+        End Try
+    End Sub
+
+    <Test()> Public Sub ElCalculoPorDiscapacidadYSexoCuentaLosContratosEnVigorDelMes()
+        Dim form As CIMnto = AbrirConsulta("CITRABAJADORESDISCAPACIDADSEXO")
+        Try
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Lanzar Cálculo", Function(f As Form, t As String) DialogResult.Yes)
+            CollectionAssert.Contains(textos, "Proceso finalizado correctamente.")
+            Dim personas As Integer = 0
+            For i As Integer = 0 To form.Grid.RowCount - 1
+                If CStr(form.Grid.GetRow(i).Cells("IDEmpresa").Value) = Empresa Then
+                    personas += CInt(form.Grid.GetRow(i).Cells("NumHombres").Value) + CInt(form.Grid.GetRow(i).Cells("NumMujeres").Value)
+                End If
+            Next
+            Assert.GreaterOrEqual(personas, 2, "RH01 and RH02 are in force in E1")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub ElCalculoPorRangoDeEdadCuentaLosContratosEnVigorDelMes()
+        Dim form As CIMnto = AbrirConsulta("CITRABAJADORESRANGOEDAD")
+        Try
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Lanzar Cálculo", Function(f As Form, t As String) DialogResult.Yes)
+            CollectionAssert.Contains(textos, "Proceso finalizado correctamente.")
+            Dim fila As Janus.Windows.GridEX.GridEXRow = form.Grid.GetRow(Pantallas.Fila(form.Grid, "IdEmpresa", Empresa))
+            Assert.GreaterOrEqual(CDbl(fila.Cells("TotalContratosRango").Value), 2, "RH01 and RH02 are in force in E1")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub LaSeleccionDeOrigenDeEncuestaListaLosOperarios()
+        Dim form As CIMnto = AbrirConsulta("CISELECCIONORIGENENCUESTA")
+        Try
+            CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDOperario"), "RH01")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,106 @@
+Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
+Imports Cyrinex.Expertis.Engine.UI
+
+' 019 ControlCaja: each of the till's screens opened from its menu item shows its seeded rows (the
+' ticket TK019-1 of till C019, its voucher VL019-1, the transfer request ST019-1 and its note
+' AT019-1), and the maintenance screens save through their business objects.
+<TestFixture()> Public Class CajaPantallasTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarPantallas()
+        ShellSession.CloseForms()
+    End Sub
+
+    <Test()> Public Sub ControlDeVentasMuestraElTicketYGuardaSuTexto()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("TPVGV"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {190101})
+        System.Windows.Forms.Application.DoEvents()
+        Assert.AreEqual("TK019-1", form.CurrentRow("NAlbaran"))
+        form.CurrentRow("Texto") = "Envolver para regalo"
+        Pantallas.SinMensajes(Sub() form.UpdateData())
+        Assert.AreEqual("Envolver para regalo", New AlbaranVentaCabecera().SelOnPrimaryKey(190101).Rows(0)("Texto"))
+    End Sub
+
+    <Test()> Public Sub TarjetasYValesMuestraElValeConSuSaldoYGuardaSuCaducidad()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("TPVTARJETAS"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {"VL019-1", 190101})
+        System.Windows.Forms.Application.DoEvents()
+        Assert.AreEqual("VL019-1", form.CurrentRow("IDVale"))
+        Assert.AreEqual(15, CDbl(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "NtbSaldoPendiente").Value), 0.0001)
+        Dim caducidad As Date = Date.Today.AddMonths(6)
+        form.CurrentRow("FechaCaducidad") = caducidad
+        Pantallas.SinMensajes(Sub() form.UpdateData())
+        Dim vale As DataTable = New Cyrinex.Expertis.Business.TPV.TPVVale().SelOnPrimaryKey("VL019-1", 190101)
+        Assert.AreEqual(caducidad, CDate(vale.Rows(0)("FechaCaducidad")))
+    End Sub
+
+    <Test()> Public Sub SolicitudesDeTransferenciaMuestraLaSolicitudYGuardaSuAlmacenDeDestino()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("SOLTRANS"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {190201})
+        System.Windows.Forms.Application.DoEvents()
+        Assert.AreEqual("ST019-1", form.CurrentRow("NSolicitud"))
+        CollectionAssert.Contains(Pantallas.Columna(Pantallas.Control(Of Grid)(form, "jngLineaTransf"), "IDArticulo"), "CAJ019-LIB")
+        form.CurrentRow("IDAlmacenDestino") = "A4ALM"
+        Pantallas.SinMensajes(Sub() form.UpdateData())
+        Assert.AreEqual("A4ALM", New Cyrinex.Expertis.Business.TPV.SolicitudTransferenciaCabecera().SelOnPrimaryKey(190201).Rows(0)("IDAlmacenDestino"))
+    End Sub
+
+    <Test()> Public Sub RecepcionDeTransferenciasMuestraElAlbaranYSusLineas()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("ALBTRANS"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {190301})
+        System.Windows.Forms.Application.DoEvents()
+        Assert.AreEqual("AT019-1", form.CurrentRow("NAlbaranTransferencia"))
+        CollectionAssert.Contains(Pantallas.Columna(Pantallas.Control(Of Grid)(form, "jngGenerarTrans"), "IDArticulo"), "CAJ019-LIB")
+    End Sub
+
+    <Test()> Public Sub GenerarTransferenciasMuestraLoQueQuedaPorEnviarDeLaSolicitud()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("TPVGENTRANS"), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Dim fila As Integer = Pantallas.Fila(form.Grid, "IdSolicitud", "190201")
+        Assert.AreEqual(3, CDbl(form.Grid.GetRow(fila).Cells("CantidadATransferir").Value), 0.0001)
+    End Sub
+
+    <Test()> Public Sub TransferenciasPendientesMuestraLaLineaEnviada()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("TPVTRANSPEND"), CIMnto)
+        ' On opening both firm and forecast lines are hidden; the line sent is a forecast (its stock
+        ' not yet moved): the second state filter hides the firm ones only.
+        Pantallas.Campo(Of Object)(form, "cbxEstadoStock2").Value = CInt(enumavlEstadoStock.esFirme)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDAlbaranTransferencia"), "190301")
+    End Sub
+
+    <Test()> Public Sub ConsultaDeTarifasMuestraElPrecioDeUnArticulo()
+        Dim form As CIMnto = DirectCast(Consulta("TPVTARIFAS"), CIMnto)
+        CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDArticulo"), "CAJ019-CAM")
+        Dim precio As DataRow = DirectCast(form.Grid.DataSource, DataTable).Select("IDTarifa = 'T019' AND IDArticulo = 'CAJ019-CAM'")(0)
+        Assert.AreEqual(12.1, CDbl(precio("PVP")), 0.0001)
+        Assert.AreEqual("Tarifa de la tienda", precio("DescTarifa"))
+    End Sub
+
+    <Test()> Public Sub ArqueoDeCajaMuestraLosTicketsDelDia()
+        Dim form As System.Windows.Forms.Form = Pantallas.Abrir("TPVARQUEO")
+        Dim grid As Grid = Pantallas.Campo(Of Grid)(form, "GrdAlbaranesRes")
+        CollectionAssert.Contains(Pantallas.Columna(grid, "IDAlbaran"), "190101")
+    End Sub
+
+    <Test()> Public Sub ControlDeCajaMuestraLasVentasEnEfectivo()
+        Dim form As System.Windows.Forms.Form = Pantallas.Abrir("TPVCONTROL")
+        Dim grid As Grid = Pantallas.Campo(Of Grid)(form, "GridVentasEfectivo")
+        CollectionAssert.Contains(Pantallas.Columna(grid, "NAlbaran"), "TK019-1")
+    End Sub
+
+    ''' <summary>A query opened from its menu item, answering Yes to running it without a filter.</summary>
+    Private Shared Function Consulta(ByVal [alias] As String) As System.Windows.Forms.Form
+        Dim form As System.Windows.Forms.Form = Nothing
+        Pantallas.Responder(Sub() form = ShellSession.OpenProgram([alias]), System.Windows.Forms.DialogResult.Yes)
+        Return form
+    End Function
+
+End Class
