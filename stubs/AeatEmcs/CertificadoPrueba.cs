@@ -50,7 +50,7 @@ namespace AeatEmcs
         /// <summary>
         /// Puts the certificate in the user's personal store and makes it trusted, so that the
         /// program's search by serial number among the valid certificates finds it: Mono checks a
-        /// certificate against its own trust folder (~/.config/.mono/new-certs/Trust, one PEM file
+        /// certificate against its own trust folder (.mono/new-certs/Trust in the user's config folder, one PEM file
         /// named by the OpenSSL hash of the subject), besides the store's Root.
         /// </summary>
         public static void Instalar(X509Certificate2 c)
@@ -79,8 +79,8 @@ namespace AeatEmcs
 
         static string RutaConfianza(X509Certificate2 c)
         {
-            var home = Environment.GetEnvironmentVariable("HOME") ?? Environment.GetFolderPath(Environment.SpecialFolder.UserProfile);
-            return Path.Combine(home, ".config", ".mono", "new-certs", "Trust", HashSujeto(c).ToString("x8") + ".0");
+            var config = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData);
+            return Path.Combine(config, ".mono", "new-certs", "Trust", HashSujeto(c).ToString("x8") + ".0");
         }
 
         // OpenSSL's subject hash: the subject's RDN sets with their values as lower-case UTF-8

@@ -68,16 +68,16 @@
     ''' </summary>
     <Test()> Public Sub ImpresionFacturas_GeneraFirmaYEnviaElPdf()
         Dim dirPdf As String = Path.Combine(Carpeta, "PDF")
-        ' The certificate goes into the user's store with its private key as Mono's certmgr puts it
-        ' there (Mono's store keeps the keys apart, and X509Store.Add stores no key).
+        ' The certificate goes into the store the program opens, "MY" (a store name Windows reads
+        ' in any case and Mono does not), and its private key as Mono's certmgr puts it there
+        ' (Mono keeps the keys apart, and X509Store.Add stores no key).
         Dim cert As X509Certificate2 = Expertis.Stubs.SII.CertificadoPrueba.Crear("B03600000", "Facturas electrónicas")
-        Dim cer As String = Path.Combine(Carpeta, "firma.cer"), pfx As String = Path.Combine(Carpeta, "firma.pfx")
-        File.WriteAllBytes(cer, cert.Export(X509ContentType.Cert))
+        Dim pfx As String = Path.Combine(Carpeta, "firma.pfx")
         File.WriteAllBytes(pfx, cert.Export(X509ContentType.Pfx, "factelec"))
-        Certmgr("-add -c My """ & cer & """")
         Certmgr("-importKey -c -p factelec My """ & pfx & """")
-        Dim almacen As New X509Store(StoreName.My, StoreLocation.CurrentUser)
+        Dim almacen As New X509Store("MY", StoreLocation.CurrentUser)
         almacen.Open(OpenFlags.ReadWrite)
+        almacen.Add(New X509Certificate2(cert.Export(X509ContentType.Cert)))
         Sql("UPDATE tbParametro SET Valor = '" & dirPdf & "' WHERE IDParametro = 'DIRFACELEC'")
         Sql("UPDATE tbParametro SET Valor = '1' WHERE IDParametro = 'FEULTCERT'")
         Sql("UPDATE tbParametro SET Valor = '" & cert.SerialNumber & "' WHERE IDParametro = 'FEIDCERT'")
