@@ -27,7 +27,7 @@
 
     Private Shared Function Certificado() As X509Certificate2
         ' Made at run time: no key is kept in the repository.
-        Return Expertis.Stubs.SII.CertificadoPrueba.Crear("B03200000", "Facturas electrónicas")
+        Return CertificadoPrueba.Crear("B03200000", "Facturas electrónicas")
     End Function
 
     ''' <summary>The signed PDF of the seeded invoice, pending to be sent to this address, as FacturacionElectronica leaves it.</summary>

@@ -71,7 +71,7 @@
         ' The certificate goes into the store the program opens, "MY" (a store name Windows reads
         ' in any case and Mono does not), and its private key as Mono's certmgr puts it there
         ' (Mono keeps the keys apart, and X509Store.Add stores no key).
-        Dim cert As X509Certificate2 = Expertis.Stubs.SII.CertificadoPrueba.Crear("B03600000", "Facturas electrónicas")
+        Dim cert As X509Certificate2 = CertificadoPrueba.Crear("B03600000", "Facturas electrónicas")
         Dim pfx As String = Path.Combine(Carpeta, "firma.pfx")
         File.WriteAllBytes(pfx, cert.Export(X509ContentType.Pfx, "factelec"))
         Certmgr("-importKey -c -p factelec My """ & pfx & """")

@@ -1,5 +1,5 @@
-// Makes, at run time, the certificate the EMCS screens present to the agency and sign with (a key
-// pair and a self-issued certificate in memory: no key is kept in the repository or on disk).
+// Makes, at run time, the certificate the screens present to the tax agencies' stand-ins and sign
+// with (a key pair and a self-issued certificate in memory: no key is kept in the repository or on disk).
 using System;
 using System.IO;
 using System.Security.Cryptography.X509Certificates;
@@ -13,7 +13,7 @@ using Org.BouncyCastle.Pkcs;
 using Org.BouncyCastle.Security;
 using Org.BouncyCastle.X509;
 
-namespace AeatEmcs
+namespace Expertis.TestSupport
 {
     public static class CertificadoPrueba
     {
@@ -38,12 +38,12 @@ namespace AeatEmcs
             g.AddExtension(X509Extensions.ExtendedKeyUsage, false, new ExtendedKeyUsage(KeyPurposeID.IdKPClientAuth));
             var cert = g.Generate(new Asn1SignatureFactory("SHA256WITHRSA", par.Private, rnd));
             var almacen = new Pkcs12StoreBuilder().Build();
-            almacen.SetKeyEntry("emcs", new AsymmetricKeyEntry(par.Private), new[] { new X509CertificateEntry(cert) });
+            almacen.SetKeyEntry("prueba", new AsymmetricKeyEntry(par.Private), new[] { new X509CertificateEntry(cert) });
             var clave = Guid.NewGuid().ToString("N");
             using (var ms = new MemoryStream())
             {
                 almacen.Save(ms, clave.ToCharArray(), rnd);
-                return new X509Certificate2(ms.ToArray(), clave, X509KeyStorageFlags.Exportable);
+                return new X509Certificate2(ms.ToArray(), clave, X509KeyStorageFlags.Exportable | X509KeyStorageFlags.PersistKeySet);
             }
         }
 
