@@ -395,7 +395,7 @@ Partial Public Class CIArqueoCaja
                 End If
             End If
 
-            .NtbCajaFinal.Value = Me.NtbSaldoInicialCaja.Value + .NtbTotalEfectivo.Value
+            .NtbCajaFinal.Value = Me.NtbSaldoInicialCaja.Value + Nz(.NtbTotalEfectivo.Value, 0)
 
             fltf = New Filter
             If Length(.ClbFechaAlbDesde.Value) > 0 Then

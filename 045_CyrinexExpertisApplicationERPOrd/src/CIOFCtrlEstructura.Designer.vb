@@ -113,7 +113,7 @@ Partial Class CIOFCtrlEstructura
         '
         'Grid
         '
-        Me.Grid.CheckFields = New Cyrinex.Expertis.Engine.UI.CheckFields(New Cyrinex.Expertis.Engine.UI.CheckField() {New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca1", "Cantidad", Cyrinex.Expertis.Engine.UI.CheckFieldType.Boolean, "QMovimiento"), New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca2", "Cantidad 2", Cyrinex.Expertis.Engine.UI.CheckFieldType.Boolean, "QMovimiento2")})
+        Me.Grid.CheckFields = New Cyrinex.Expertis.Engine.UI.CheckFields(New Cyrinex.Expertis.Engine.UI.CheckField() {New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca1", "Cantidad", Cyrinex.Expertis.Engine.UI.CheckFieldType.Numeric, "QMovimiento"), New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca2", "Cantidad 2", Cyrinex.Expertis.Engine.UI.CheckFieldType.Numeric, "QMovimiento2")})
         Grid_DesignTimeLayout_Reference_0.Instance = CType(resources.GetObject("Grid_DesignTimeLayout_Reference_0.Instance"), Object)
         GridEX_DesignTimeLayout.LayoutReferences.AddRange(New Janus.Windows.Common.Layouts.JanusLayoutReference() {Grid_DesignTimeLayout_Reference_0})
         GridEX_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
@@ -392,7 +392,7 @@ Partial Class CIOFCtrlEstructura
         'CIOFCtrlEstructura
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
-        Me.CheckFields = New Cyrinex.Expertis.Engine.UI.CheckFields(New Cyrinex.Expertis.Engine.UI.CheckField() {New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca1", "Cantidad", Cyrinex.Expertis.Engine.UI.CheckFieldType.Boolean, "QMovimiento"), New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca2", "Cantidad 2", Cyrinex.Expertis.Engine.UI.CheckFieldType.Boolean, "QMovimiento2")})
+        Me.CheckFields = New Cyrinex.Expertis.Engine.UI.CheckFields(New Cyrinex.Expertis.Engine.UI.CheckField() {New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca1", "Cantidad", Cyrinex.Expertis.Engine.UI.CheckFieldType.Numeric, "QMovimiento"), New Cyrinex.Expertis.Engine.UI.CheckField("CantidadMarca2", "Cantidad 2", Cyrinex.Expertis.Engine.UI.CheckFieldType.Numeric, "QMovimiento2")})
         Me.ClientSize = New System.Drawing.Size(792, 509)
         Me.EntityName = "OFControlEstructura"
         Me.KeyField = "IDOFControlEstructura"

@@ -187,7 +187,7 @@ Public Class MntCtlProdOFCompleta
 
         Dim dt As DataTable
         ' Pieces per box stay at 0 when the view has no row for this order.
-        dt = (New DataEngine).Filter(viewName:="vRptCantidadEtiquetasEmpaquetado", filter:=New FilterItem("IDOrden", FilterOperator.Equal, Me.CurrentRow("IDOrden")))
+        dt = (New DataEngine).Filter(viewName:="vRptCantidadEtiquetasEmpaquetado", dataFilter:=New FilterItem("IDOrden", FilterOperator.Equal, Me.CurrentRow("IDOrden")))
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             Me.NtbPiezasCaja.Value = dt.Rows(0).Item("QEmbalaje")
         End If
@@ -454,10 +454,12 @@ Public Class MntCtlProdOFCompleta
     Private Function EsArticuloVino() As Boolean
         If mGestionBodega Then
             If Length(Me.CurrentRow("IDArticulo")) > 0 Then
+#If BODEGA Then
                 If ExpertisApp.ExecuteTask(Of String, Boolean)(AddressOf BdgVino.EsArticuloVino, CType(Me.CurrentRow("IDArticulo"), String)) Then
                     EsArticuloVino = True
                     ExpertisApp.GenerateMessage("El Artículo {0} es de Bodega.{1} Realice su entrada mediante Operaciones de Bodega.", MessageBoxButtons.OK, MessageBoxIcon.Warning, Me.CurrentRow("IDArticulo"), vbNewLine)
                 End If
+#End If
             End If
         End If
     End Function

@@ -185,7 +185,7 @@ Public Class General
       Filtro.Add("IDTPV", FilterOperator.Equal, data.IDTPV)
     End If
 
-    If Length(data.IDCierre) > 0 Then
+    If Length(data.IDCierre) > 0 AndAlso data.IDCierre <> 0 Then
       Filtro.Add("IDCierre", FilterOperator.Equal, data.IDCierre)
     End If
 

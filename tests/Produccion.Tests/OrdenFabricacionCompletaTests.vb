@@ -1,0 +1,95 @@
+' 045 OrdenFabricacion: the complete order report (MCTLPRODOFCOMP, MntCtlProdOFCompleta) and the structure
+' control query (CIOFCTRLE, CIOFCtrlEstructura), opened from their menu items (Producción > Órdenes de
+' fabricación) over the seeded order OF045-0004 (990480: 4 tables P045-MESA in A4ALM, one top
+' P045-TAPA each with 5% waste, line 990481) and its report 990484 whose 2 tops (line 990485) have no
+' stock movement yet (db/app/seed/52_045_OrdenFabricacion.sql).
+<TestFixture()> Public Class OrdenFabricacionCompletaTests
+
+    Private Const IDOrden As Integer = 990480
+    Private Const IDMaterial As Integer = 990481
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    Private Shared Function Stock(ByVal articulo As String) As Double
+        Return CDbl(New ArticuloAlmacen().SelOnPrimaryKey(articulo, "A4ALM").Rows(0)("StockFisico"))
+    End Function
+
+    Private Shared Function Consumida() As Double
+        Return CDbl(New OrdenEstructura().SelOnPrimaryKey(IDMaterial).Rows(0)("QConsumida"))
+    End Function
+
+    <Test()> Public Sub MntCtlProdOFCompletaDescuentaElMaterialYDaEntradaALasMesas()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MCTLPRODOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDOrden}))
+            Assert.AreEqual("OF045-0004", form.CurrentRow("NOrden"))
+            Assert.AreEqual("OF045-0004", Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "TxtNOrden").Text)
+            CollectionAssert.AreEqual({"P045-TAPA"}, Pantallas.Columna(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "grxMateriales"), "IDComponente"))
+            Dim tapas As Double = Stock("P045-TAPA")
+            Dim mesas As Double = Stock("P045-MESA")
+            Dim consumido As Double = Consumida()
+
+            ' 2 good tables: the top line is saved with 2 * 1 * 1.05 to discount.
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "ntbBuenas").Value = 2
+            Pantallas.Accion(form, "Actualizar cantidad a descontar", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+            Assert.AreEqual(2.1, CDbl(New OrdenEstructura().SelOnPrimaryKey(IDMaterial).Rows(0)("QDescontar")), 0.0001)
+
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Actualizar OF. completa", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+
+            Dim orden As DataRow = New OrdenFabricacion().SelOnPrimaryKey(IDOrden).Rows(0)
+            Assert.AreEqual(2, CDbl(orden("QFabricada")), String.Join(" | ", textos))
+            Assert.AreEqual(consumido + 2.1, Consumida(), 0.0001, "the tops consumed")
+            Assert.AreEqual(tapas - 2.1, Stock("P045-TAPA"), 0.0001, "left the warehouse")
+            Assert.AreEqual(mesas + 2, Stock("P045-MESA"), 0.0001, "and the tables entered it")
+            Dim partes As DataTable = New OFControl().Filter(New NumberFilterItem("IDOrden", IDOrden))
+            Dim completa As DataRow = partes.Select("ControlOFCompleta = true").Single()
+            Assert.AreEqual(2, CDbl(completa("QBuena")))
+            Dim lineas As DataTable = New OFControlEstructura().Filter(New NumberFilterItem("IDOFControl", completa("IDOFControl")))
+            CollectionAssert.AreEquivalent({-2.1, 2.0}, lineas.Rows.Cast(Of DataRow)().Select(Function(r) Math.Round(CDbl(r("QMovimiento")), 4)).ToList())
+            Assert.IsTrue(lineas.Rows.Cast(Of DataRow)().All(Function(r) Not IsDBNull(r("IDLineaMovimiento"))), "each line keeps its movement")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnaOrdenSinRutaNoAdmiteElParteCompleto()
+        ' OF045-0003 (990470) has no operation.
+        Dim datos As New OFControl.DataActualizarOFCompleta
+        datos.IDOrden = 990470
+        datos.Fecha = Today
+        datos.QBuena = 1
+        Dim antes As Double = CDbl(New OrdenFabricacion().SelOnPrimaryKey(990470).Rows(0)("QFabricada"))
+        Dim ex As Exception = Assert.Catch(Sub() Call New DataEngine().ExecuteTask(GetType(OFControl), "ActualizarOFCompleta", datos))
+        StringAssert.Contains("Ruta", ex.ToString())
+        Assert.AreEqual(antes, CDbl(New OrdenFabricacion().SelOnPrimaryKey(990470).Rows(0)("QFabricada")))
+        Assert.AreEqual(0, New OFControl().Filter(New NumberFilterItem("IDOrden", 990470)).Rows.Count)
+    End Sub
+
+    <Test()> Public Sub CIOFCtrlEstructuraDaSalidaALaLineaMarcadaSinMovimiento()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CIOFCTRLE"), Cyrinex.Expertis.Engine.UI.CIMnto)
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDOFControlEstructura"), "990485")
+            Dim tapas As Double = Stock("P045-TAPA")
+            Dim consumido As Double = Consumida()
+
+            Pantallas.Marcar(form, "IDOFControlEstructura", "990485")
+            Pantallas.Accion(form, "Actualizar Stock", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+
+            Dim linea As DataRow = New OFControlEstructura().SelOnPrimaryKey(990485).Rows(0)
+            Assert.IsFalse(IsDBNull(linea("IDLineaMovimiento")), "the line keeps its movement")
+            Assert.AreEqual(-2, CDbl(linea("QMovimiento")))
+            Assert.AreEqual(tapas - 2, Stock("P045-TAPA"), 0.0001)
+            Assert.AreEqual(consumido + 2, Consumida(), 0.0001)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class
