@@ -48,8 +48,7 @@ Partial Public Class MntoAlbaranVenta
 
         Fc.EntityName = "ClienteDireccion"
         ' Handlers go on a new search each call, so they never stack on one instance.
-        AddHandler Fc.SetPredefinedFilter, AddressOf AdvSearchDireccion_SetPredefinedFilter
-        AddHandler Fc.SelectionChanged, AddressOf AdvSearchDireccion_SelectionChanged
+        Me.AdvSearchDireccion = Fc
         Fc.Open()
     End Sub
 

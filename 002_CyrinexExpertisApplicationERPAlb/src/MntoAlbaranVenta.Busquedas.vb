@@ -9,13 +9,13 @@ Partial Public Class MntoAlbaranVenta
     End Sub
 
     ''' <summary>The shipping addresses of the note's customer.</summary>
-    Private Sub AdvSearchDireccion_SetPredefinedFilter(ByVal sender As Object, ByVal e As AdvSearchFilterEventArgs)
+    Private Sub AdvSearchDireccion_SetPredefinedFilter(ByVal sender As Object, ByVal e As AdvSearchFilterEventArgs) Handles AdvSearchDireccion.SetPredefinedFilter
         e.Filter.Add(New StringFilterItem("IDCliente", Me.AdvIDCliente.Text))
         e.Filter.Add(New BooleanFilterItem("Envio", True))
     End Sub
 
     ''' <summary>The address chosen becomes the note's shipping address.</summary>
-    Private Sub AdvSearchDireccion_SelectionChanged(ByVal sender As Object, ByVal e As AdvSearchSelectionChangedEventArgs)
+    Private Sub AdvSearchDireccion_SelectionChanged(ByVal sender As Object, ByVal e As AdvSearchSelectionChangedEventArgs) Handles AdvSearchDireccion.SelectionChanged
         If Not e.Selected Is Nothing AndAlso e.Selected.Rows.Count > 0 Then
             Me.advIDDireccionEnvio.Text = e.Selected.Rows(0)("IDDireccion")
             Me.RecordsState = RecordsState.Modified

@@ -17,7 +17,7 @@ Imports Cyrinex.Expertis.Application.ERP.XCalendar
 Imports Cyrinex.Expertis.Business.GD.ConsultaDisponibilidadAlquiler
 
 
-Imports Task = Cyrinex.Expertis.Engine.BE.BusinessProcesses.Task
+Imports Task = Cyrinex.Expertis.Engine.BE.BusinessProcesses.TaskAttribute
 Imports Cyrinex.Expertis.Business.Financiero
 
 #End Region
@@ -185,7 +185,7 @@ Partial Class MntoAlquiler
         Me.ndTrabajos.PrimaryDataFields = aFields
         Me.ndTrabajos.SecondaryDataFields = aFields
 
-        Me.ndTrabajos.RelationMode = RelationMode.Simple
+        Me.ndTrabajos.RelationMode = RelationMode.ChildMode
         Me.ndTrabajos.ViewName = "VFrmAlquilerTrabajos"
         Me.GridTrabajos.ViewName = Me.ndTrabajos.ViewName
         Me.ndTrabajos.UpdateOrder = -1

@@ -268,7 +268,7 @@ Partial Public Class MntoAlquiler
     ''' record is being created. The orders grid is refiltered only when its tab is showing.
     ''' </summary>
     Private Sub FiltrosArbol(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOServicioFind.LostFocus, cbxEstadoDistintoDE.ValueChanged
-        If Not (Me.RecordsState = Engine.UI.RecordsState.Creating) Then
+        If Not (Me.RecordsState = Engine.UI.RecordsState.Creating) AndAlso Not IsNothing(Me.dtTrabajos) Then
             Me.RefreshArbolTrabajos()
             If Me.TabTrabajos.SelectedTab.Key = "Ordenes" Then
                 Me.FiltrarGridTrabajos()

@@ -9,6 +9,8 @@ Public Class FrmPersonaContacto
     Public Enum TipoContacto
         Cliente = 0
         Proveedor = 1
+        ' The contacts of a customer's project or rental (003): the project is given in Descripcion.
+        Obra = 2
     End Enum
 
     ''' <summary>The kind of customer whose contacts are shown (a customer, or a distributor of another).</summary>
@@ -25,7 +27,16 @@ Public Class FrmPersonaContacto
                                     Optional ByVal cliente As TipoCliente = TipoCliente.Cliente)
         mID = ID
         With GridContactos
-            If tipo = TipoContacto.Proveedor Then
+            If tipo = TipoContacto.Obra Then
+                mCampo = "IDObra"
+                mID = Descripcion
+                .EntityName = "ObraPersonaContacto"
+                .ViewName = "tbObraPersonaContacto"
+                Dim fObra As New Filter
+                fObra.Add(New NumberFilterItem(mCampo, CInt(Descripcion)))
+                .Filter = fObra
+                .DataSource = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter(.ViewName, fObra)
+            ElseIf tipo = TipoContacto.Proveedor Then
                 mCampo = "IDProveedor"
                 .EntityName = "ProveedorPersonaContacto"
                 .ViewName = "tbProveedorPersonaContacto"
@@ -34,11 +45,13 @@ Public Class FrmPersonaContacto
                 .EntityName = "ClientePersonaContacto"
                 .ViewName = "tbClientePersonaContacto"
             End If
-            Dim f As New Filter
-            f.Add(New StringFilterItem(mCampo, ID))
-            .Filter = f
+            If tipo <> TipoContacto.Obra Then
+                Dim f As New Filter
+                f.Add(New StringFilterItem(mCampo, ID))
+                .Filter = f
+            End If
         End With
-        Me.Text = "Personas de Contacto - " & ID & If(Length(Descripcion) > 0, " - " & Descripcion, String.Empty)
+        Me.Text = "Personas de Contacto - " & ID & If(Length(Descripcion) > 0 AndAlso tipo <> TipoContacto.Obra, " - " & Descripcion, String.Empty)
         Me.ShowDialog()
     End Sub
 

@@ -80,7 +80,9 @@ namespace Cyrinex.Expertis.Engine
         // The shipments' deposit consumptions (156): the query again after the notes are made.
         RequeryFromPosition = Refresh,
         // The projects screen (044): the first, last, next or previous record, a given one, and the data read again.
-        MoveFirst = GoFirst, MoveLast = GoLast, MoveNext = GoNext, MovePrevious = GoPrevious, MoveTo = GoRecord, RefreshData = Refresh
+        MoveFirst = GoFirst, MoveLast = GoLast, MoveNext = GoNext, MovePrevious = GoPrevious, MoveTo = GoRecord, RefreshData = Refresh,
+        // The rental screen (003): the contract under the filter it gives (Normal).
+        Normal = All
 			}
 			#endregion
 }

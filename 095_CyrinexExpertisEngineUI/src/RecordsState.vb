@@ -174,4 +174,9 @@ Public Enum RecordsState
     DirtyChild = Modified
     ' The deposits by building (005): the query's rows are saved ones (OldItem).
     OldItem = Saved
+    ' The rental screen (003): a saved record shown (SavedRecord), edited (DataEdit), and one whose
+    ' detail (its address) was changed by code and is to be saved (NewDetail).
+    SavedRecord = Saved
+    DataEdit = Modified
+    NewDetail = Modified
 End Enum

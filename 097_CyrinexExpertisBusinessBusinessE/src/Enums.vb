@@ -1736,6 +1736,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The sales delivery note screen's (002) names of the invoice address.
         Facturacion = cdDireccionFactura
         Facturación = cdDireccionFactura
+        ' The rental screen's (003) customer's shipping address.
+        ClienteEnvio = cdDireccionEnvio
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2026,6 +2028,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The projects screens' (044) inactive project or task: no state of these is inactive (a project
         ' takes hours from its first state on), so the value lies below them all.
         Inactivo = -1
+        ' The rental screen's (003) names: a contract pending (not started), closed, finished, and one whose income is expected (closed to changes).
+        Pendiente = ocProyectado
+        Cerrado = ocTerminado
+        ocEstadoTerminado = ocTerminado
+        IngresoPrevisto = ocTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2283,6 +2290,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omAPorAlquiler
         omTFAExpedicion = omAPorExpedicion
         omTFAAlquiler = omAPorAlquiler
+        ' The rental screen's (003) names: billed per work (its due dates), billed by periods (the rental).
+        PorTrabajos = omAPorVencimientos
+        PorPeriodos = omAPorAlquiler
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2297,6 +2307,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         omEstadoEnProceso = omParcServido
         ' The projects screen's (044) material line not yet committed (pending).
         Sincomprometer = omPendiente
+        ' The rental screen's (003) material line in process.
+        EnProceso = omParcServido
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2476,6 +2488,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Inactivo = -1
         otDefinitivo = otTerminado
         otEstadoEnTramitacion = otTerminado
+        ' The rental screen's (003) finished work order (Fresado: its material read-only), and a finished one.
+        Fresado = otTerminado
+        otEstadoTerminado = otTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2524,6 +2539,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Precio_cerrado = otfPorVencimientos
         Presupuestable = otfPorConceptos
         E7_Certificacion = otfPorUdsObra
+        ' The rental screen's (003) work billed by its material (the rental's prices and material).
+        TipoMaterial = otfPorAlquiler
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2641,6 +2658,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Centros = ottfCentro
         GastosViaje = ottfGasto
         Varios = ottfVarios
+        ' The rental screen's (003) due dates of a rented material line.
+        Alquiler = ottfMaterial
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

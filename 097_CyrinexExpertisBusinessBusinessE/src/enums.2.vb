@@ -19,6 +19,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Condiciones = otaDtoGeneral
         Tipo = otaDtoPorTipo
         Familia = otaDtoPorTipoFamilia
+        ' The rental screen's (003) discount line of every type and family (TODOS).
+        TODOS = otaDtoGeneral
     End Enum
 
     Public Enum otaTipoSeguros
@@ -30,6 +32,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Articulo = otaSegArticulo
         Tipo = otaSegPorTipo
         Familia = otaSegPorTipoFamilia
+        ' The rental screen's (003) names: a line of one article (Cantidad), the general one (Default).
+        Cantidad = otaSegArticulo
+        [Default] = otaSegGeneral
     End Enum
 
     Public Enum optaTipo
