@@ -47,7 +47,7 @@ Partial Public Class ControlVentas
     End Sub
 
     ''' <summary>The line edited shows on the customer's display when the till has one.</summary>
-    Private Sub GrdTPV_CellEdited(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles GrdTPV.CellEdited, GrdTPV.SelectionChanged
+    Private Sub GrdTPV_CellEdited(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdTPV.CellEdited, GrdTPV.SelectionChanged
         If MStTPVInfo IsNot Nothing AndAlso MStTPVInfo.OptionVisor AndAlso GrdTPV.Row >= 0 Then
             TextoAVisor(GrdTPV.GetValue("DescArticulo") & " " & GrdTPV.GetValue("QServida"))
         End If

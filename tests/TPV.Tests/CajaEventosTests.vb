@@ -59,7 +59,7 @@
     ''' also the ticket's till seller.
     ''' </summary>
     <Test()> Public Sub ControlDeVentasOfreceLosVendedoresDeCajaYCopiaElElegidoAlTicket()
-        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("TPVGV"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = CajaEventosEvfTests.AbrirControlDeVentas()
         form.NavigateToPrimaryKey(New Object() {190101})
         System.Windows.Forms.Application.DoEvents()
         Dim vendedor As Cyrinex.Expertis.Engine.UI.AdvSearch = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "advIdVendedor")

@@ -19,7 +19,7 @@ Imports Cyrinex.Expertis.Engine.UI
     End Sub
 
     <Test()> Public Sub ControlDeVentasMuestraElTicketYGuardaSuTexto()
-        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("TPVGV"), SimpleMnto)
+        Dim form As SimpleMnto = CajaEventosEvfTests.AbrirControlDeVentas()
         form.NavigateToPrimaryKey(New Object() {190101})
         System.Windows.Forms.Application.DoEvents()
         Assert.AreEqual("TK019-1", form.CurrentRow("NAlbaran"))

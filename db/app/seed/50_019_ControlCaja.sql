@@ -17,8 +17,8 @@ VALUES (190001, 'TPV086CLI', 'Clientes de mostrador', 'Plaza Mayor 1', '28001', 
 -- Rows the till's screens show: a ticket of till C019 at the shop with its cash payment, a
 -- voucher issued by it, a transfer request between the shop's stores and its delivery note.
 INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, fechaalbaran, idcliente, idcentrogestion, idtpv, idvendedortpv,
-                                    ticket, aparcado, estado, imptotal, baseimponible, idformapago)
-VALUES (190101, 'TK019-1', CURRENT_DATE, 'TPV086CLI', 'TPV086', 'C019', 'VEN086', true, false, 0, 24.2, 20, 'EF086');
+                                    ticket, aparcado, estado, imptotal, baseimponible, idformapago, idvendedor, iddireccion)
+VALUES (190101, 'TK019-1', CURRENT_DATE, 'TPV086CLI', 'TPV086', 'C019', 'VEN086', true, false, 0, 24.2, 20, 'EF086', 'VEN086', 190001);
 INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idtipoiva, qservida, precio, importe)
 VALUES (190102, 190101, 'CAJ019-CAM', 'Camiseta', 'G019', 2, 10, 20);
 INSERT INTO tbalbaranventaformapago (idalbventaformapago, idalbaran, idformapago, importe, entregado)
