@@ -185,7 +185,7 @@ Public Class MntoProcesoCalidad
                 Length(grdControlProceso.GetValue("NumControl")) > 0 AndAlso _
                 Length(grdControlProceso.GetValue("FechaControl")) > 0 Then
 
-                filPremises.Add("TipoPauta", FilterOperator.Equal, enumTipoPautaCalidad.ControlPautaProceso, FilterType.String)
+                filPremises.Add("TipoPauta", FilterOperator.Equal, enumTipoPautaCalidad.ControlPautaProceso, FilterType.Numeric)
                 filPremises.Add(New NumberFilterItem("NumControl", FilterOperator.Equal, grdControlProceso.GetValue("NumControl")))
                 filPremises.Add(New DateFilterItem("FechaControl", FilterOperator.Equal, grdControlProceso.GetValue("FechaControl")))
 

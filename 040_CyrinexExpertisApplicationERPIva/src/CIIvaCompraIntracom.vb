@@ -159,6 +159,7 @@ Public Partial Class CIIVACompraIntracom
 
                 Grid.FrozenColumns = 4
             End If
+            Me.SetCIPrimaryObject(Me.Grid, False)
 
             fwiTotalBImp.Value = 0
             fwiTotalIVA.Value = 0

@@ -403,15 +403,15 @@ Partial Public Class MntoFichaTrabajador
                         advIDContratoSS.Text = ndContratos.Row("IDContratoSS", DataRowVersion.Original)
                     End If
 
-                    ' The situation is copied only when the returned value converts to True; a
-                    ' value converting to False leaves the control unchanged.
-                    If CType(e.Data, Dictionary(Of String, Object)).ContainsKey("IDSituacion") AndAlso CType(e.Data("IDSituacion"), Boolean) Then
+                    ' The situation is copied only when one is returned; an empty value leaves
+                    ' the control unchanged.
+                    If CType(e.Data, Dictionary(Of String, Object)).ContainsKey("IDSituacion") AndAlso Length(e.Data("IDSituacion")) > 0 Then
                         advIdSituacion2.Text = e.Data("IDSituacion")
                     End If
 
-                    ' Same rule as IDSituacion: a value converting to False leaves the detail
-                    ' control unchanged.
-                    If CType(e.Data, Dictionary(Of String, Object)).ContainsKey("IDSituacionDetalle") AndAlso CType(e.Data("IDSituacionDetalle"), Boolean) Then
+                    ' Same rule as IDSituacion: an empty value leaves the detail control
+                    ' unchanged.
+                    If CType(e.Data, Dictionary(Of String, Object)).ContainsKey("IDSituacionDetalle") AndAlso Length(e.Data("IDSituacionDetalle")) > 0 Then
                         advIdSituacionDetalle2.Text = e.Data("IDSituacionDetalle")
                     End If
                     If CType(e.Data, Dictionary(Of String, Object)).ContainsKey("InfoIT") Then

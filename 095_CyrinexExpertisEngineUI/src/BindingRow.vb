@@ -236,7 +236,13 @@ Friend Class BindingUtil
             'comparamos el valor del origen con el objeto seteado en el control
             If [Global].AreDifferents(originalValue, bindedValue) Then
                 ' .NET's EndCurrentEdit takes the control's new value into the record; Mono's does not.
-                bind.WriteValue()
+                ' A value the field can't hold stays out of the record, as .NET's formatting binding
+                ' leaves it (Mono's throws).
+                Try
+                    bind.WriteValue()
+                Catch ex As ArgumentException
+                    Return False
+                End Try
                 bind.BindingManagerBase.EndCurrentEdit()
             End If
         End If

@@ -340,7 +340,7 @@ CREATE VIEW "vFrmMntoClienteCompradores" AS
 
 -- The counters of the sales invoices, for the customer's series of credit and debit notes.
 CREATE VIEW "vContadoresSeriesAbonoCargo" AS
-    SELECT c."IDContador", c."DescContador"
+    SELECT c."IDContador", c."DescContador", e."Entidad"
       FROM "tbMaestroContador" c
       JOIN "tbEntidadContador" e ON e."IDContador" = c."IDContador"
      WHERE e."Entidad" = 'FacturaVentaCabecera';

@@ -128,12 +128,14 @@ CREATE OR REPLACE VIEW "vSIIFBICIExpertis" AS
     SELECT v.*, v."IDFacturaInversion"::varchar AS "ID" FROM "vSIIControlEnvioLineas" v WHERE v."IDFacturaInversion" IS NOT NULL;
 CREATE OR REPLACE VIEW "vSIIFIntraCIExpertis" AS
     SELECT v.*, v."IDFacturaIntracomunitaria"::varchar AS "ID" FROM "vSIIControlEnvioLineas" v WHERE v."IDFacturaIntracomunitaria" IS NOT NULL;
--- A sending line of collections stands for an invoice (IDFacturaCobro); its details name the collections.
+-- A sending line of collections stands for an invoice (IDFacturaCobro); its details name the collections
+-- (IDVencimiento: the collection, as CICobrosEmitidos filters the states of one).
 CREATE OR REPLACE VIEW "vSIICobrosCIExpertis" AS
     SELECT v."IDSIIControlEnvioLinea", v."IDSIIControlEnvio", v."IDFactura", COALESCE(d."IDCobro", v."IDCobro") AS "IDCobro",
            COALESCE(d."IDCobro", v."IDCobro")::varchar AS "ID", v."NFactura", v."FechaExpedicionFacturaEmisor", v."RazonSocial",
            v."Ejercicio", v."Periodo", v."TipoOperacion", v."EstadoEnvio", v."EstadoRegistro", v."CodigoError",
-           v."DescripcionError", v."CSV", v."FechaEnvio", v."FicheroEnviado", v."FicheroRecibido", v."FechaCreacionAudi"
+           v."DescripcionError", v."CSV", v."FechaEnvio", v."FicheroEnviado", v."FicheroRecibido", v."FechaCreacionAudi",
+           COALESCE(d."IDCobro", v."IDCobro") AS "IDVencimiento"
     FROM "vSIIControlEnvioLineas" v
     LEFT JOIN "tbSIIControlEnvioLineaDetalle" d ON d."IDSIIControlEnvioLinea" = v."IDSIIControlEnvioLinea"
     WHERE v."IDFacturaCobro" IS NOT NULL OR v."IDCobro" IS NOT NULL;
@@ -301,3 +303,122 @@ CREATE OR REPLACE VIEW "vSIICobros" AS
 -- The header of the queries to the agency (the declarant, as the other headers).
 CREATE OR REPLACE VIEW "vSIICabeceraConsultaSII" AS
     SELECT * FROM "vSIICabeceraAltas";
+
+-- The sending of issued (FE) and received (FR) invoices (084 SII_SuministroFacturasEmitidas /
+-- SII_SuministroFacturasRecibidas). The part of the invoice for the SII: the period it is declared in
+-- (its declaration date, else its date), whether it is posted and declared, and its party's document type.
+CREATE OR REPLACE VIEW "vSIIFEIdentificacion" AS
+    SELECT c."IDFactura",
+           CAST(EXTRACT(YEAR FROM COALESCE(c."FechaParaDeclaracion", c."FechaFactura")) AS integer) AS "Ejercicio",
+           lpad(CAST(EXTRACT(MONTH FROM COALESCE(c."FechaParaDeclaracion", c."FechaFactura")) AS varchar), 2, '0') AS "Periodo",
+           CASE WHEN c."NAsiento" IS NULL THEN 0 ELSE 1 END AS "Contabilizado",
+           CASE WHEN c."NDeclaracionIVA" IS NULL THEN 0 ELSE 1 END AS "Declarada",
+           cl."TipoDocIdentidad" AS "TipoDocIdentidadCliente"
+    FROM "tbFacturaVentaCabecera" c
+    LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente";
+CREATE OR REPLACE VIEW "vSIIFRIdentificacion" AS
+    SELECT c."IDFactura",
+           CAST(EXTRACT(YEAR FROM COALESCE(c."FechaParaDeclaracion", c."FechaFactura")) AS integer) AS "Ejercicio",
+           lpad(CAST(EXTRACT(MONTH FROM COALESCE(c."FechaParaDeclaracion", c."FechaFactura")) AS varchar), 2, '0') AS "Periodo",
+           CASE WHEN c."NAsiento" IS NULL THEN 0 ELSE 1 END AS "Contabilizado",
+           CASE WHEN c."NDeclaracionIVA" IS NULL THEN 0 ELSE 1 END AS "Declarada",
+           p."TipoDocIdentidad" AS "TipoDocIdentidadProveedor", c."IDFacturaDUA" AS "IDFacturaAduana"
+    FROM "tbFacturaCompraCabecera" c
+    LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor";
+
+-- The issued invoices to declare: the company as issuer, the invoice's number and date, its customer as
+-- counterpart, its keys (type F1 and general regime 01 where the invoice has none), subject and not exempt
+-- (S1), the invoice it corrects.
+CREATE OR REPLACE VIEW "vSIIFE" AS
+    SELECT c."IDFactura", c."NFactura", i."Ejercicio", i."Periodo", i."Contabilizado",
+           upper(d."CIF") AS "IDEmisorFactura", upper(c."NFactura") AS "NumSerieFacturaEmisor",
+           NULL::varchar AS "NumSerieFacturaEmisorResuFin",
+           to_char(c."FechaFactura", 'DD-MM-YYYY') AS "FechaExpedicionFacturaEmisor",
+           COALESCE(c."DevolucionIvaViajeros", false) AS "DevolucionIvaViajeros",
+           COALESCE(c."IDClaveTipoFactura", 'F1') AS "TipoFactura",
+           CASE WHEN c."IDFacturaRectificada" IS NOT NULL THEN 'I' END AS "TipoFacturaRectificativa",
+           upper(r."NFactura") AS "IDFacturaRectFENS", to_char(r."FechaFactura", 'DD-MM-YYYY') AS "IDFacturaRectFEFE",
+           NULL::numeric AS "BaseRectificada", NULL::numeric AS "CuotaRectificada", NULL::numeric AS "CuotaRecargoRectificado",
+           to_char(c."FechaOperacion", 'DD-MM-YYYY') AS "FechaOperacion", c."ImpTotal" AS "ImporteTotal",
+           COALESCE(c."IDClaveRegimenEspecial", '01') AS "ClaveREoT", NULL::varchar AS "ClaveREoT1", NULL::varchar AS "ClaveREoT2",
+           NULL::varchar AS "NumRegistroAcuerdoFacturacion", NULL::numeric AS "BaseImponibleACoste",
+           'Factura ' || c."NFactura" AS "DescripcionOperacion", NULL::numeric AS "ImporteTransmisionSujetoAIVA",
+           NULL::varchar AS "EmitidaPorTerceros", NULL::varchar AS "EmitidaPorTercerosDN", NULL::varchar AS "VariosDestinatarios",
+           NULL::varchar AS "Cupon", c."NifEntidad",
+           COALESCE(c."RazonSocial", cl."RazonSocial", cl."DescCliente") AS "ContraparteNombreRazon",
+           NULL::varchar AS "ContraparteNIFRepresentante",
+           COALESCE(c."CifCliente", cl."CifCliente") AS "ContraparteNIF", COALESCE(c."CifCliente", cl."CifCliente") AS "ContraparteDocumentoID",
+           pa."CodigoISO" AS "ContraparteCodigoISO", NULL::varchar AS "ContraparteClaveIdentificacion",
+           COALESCE(c."CensadoAEAT", true) AS "CensadoAEAT",
+           false AS "TieneInmuebles", false AS "TieneExento", false AS "TieneExentoServicios",
+           NULL::numeric AS "ImporteNoSujetaOtros", NULL::numeric AS "ImporteNoSujetaTAI",
+           NULL::numeric AS "ServiciosImporteNoSujetaOtros", NULL::numeric AS "ServiciosImporteNoSujetaTAI",
+           'S1'::varchar AS "TipoNoExenta", NULL::varchar AS "ServiciosTipoNoExenta", true AS "Entrega", false AS "Servicios"
+    FROM "tbFacturaVentaCabecera" c
+    JOIN "vSIIFEIdentificacion" i ON i."IDFactura" = c."IDFactura"
+    LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
+    LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = COALESCE(c."IDPais", cl."IDPais")
+    LEFT JOIN "tbFacturaVentaCabecera" r ON r."IDFactura" = c."IDFacturaRectificada"
+    CROSS JOIN (SELECT "CIF" FROM "tbDatosEmpresa" ORDER BY "ID" LIMIT 1) d
+    WHERE COALESCE(c."EnviarSII", true);
+-- Its VAT breakdown: each VAT type's rate, base and tax (and equivalence surcharge) of the invoice's bases.
+CREATE OR REPLACE VIEW "vSIIFEDesgloseIVA" AS
+    SELECT b."IDFactura", b."IDTipoIva", t."Factor" AS "TipoImpositivo", b."BaseImponible", b."ImpIva" AS "CuotaRepercutida",
+           NULLIF(t."IVARE", 0) AS "TipoRecargoEquivalencia", NULLIF(b."ImpRE", 0) AS "CuotaRecargoEquivalencia", false AS "Servicios"
+    FROM "tbFacturaVentaBaseImponible" b
+    LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva";
+ALTER TABLE "tbSIIControlEnvioLinea" ADD COLUMN IF NOT EXISTS "NumSerieFacturaEmisorResuFin" varchar(60);
+
+-- The further keys of special regime an invoice may carry and whether a purchase is an import (read by
+-- the keys' filling before a sending, SIIGeneral.GetSQLActualizacionesMasivasCompra/Venta).
+ALTER TABLE "tbFacturaVentaCabecera" ADD COLUMN IF NOT EXISTS "IDClaveRegimenEspecial1" varchar(10);
+ALTER TABLE "tbFacturaVentaCabecera" ADD COLUMN IF NOT EXISTS "IDClaveRegimenEspecial2" varchar(10);
+ALTER TABLE "tbFacturaCompraCabecera" ADD COLUMN IF NOT EXISTS "IDClaveRegimenEspecial1" varchar(10);
+ALTER TABLE "tbFacturaCompraCabecera" ADD COLUMN IF NOT EXISTS "IDClaveRegimenEspecial2" varchar(10);
+ALTER TABLE "tbFacturaCompraCabecera" ADD COLUMN IF NOT EXISTS "Importacion" boolean DEFAULT false;
+
+-- The import invoices (an invoice whose customs document, IDFacturaDUA, is another received invoice):
+-- the customs invoice's number is the DUA's.
+CREATE OR REPLACE VIEW "vSIIFRImportacion" AS
+    SELECT c."IDFactura" AS "IDFacturaImportacion", c."IDFacturaDUA" AS "IDFacturaAduana",
+           COALESCE(a."SuFactura", a."NFactura") AS "NumeroDUA", false AS "SoloDUA"
+    FROM "tbFacturaCompraCabecera" c
+    JOIN "tbFacturaCompraCabecera" a ON a."IDFactura" = c."IDFacturaDUA";
+
+-- The received invoices to declare: the supplier as issuer and counterpart, its number and date, the
+-- invoice's keys (type F1 and general regime 01 where it has none), its VAT deducted, without reverse charge.
+CREATE OR REPLACE VIEW "vSIIFR" AS
+    SELECT c."IDFactura", c."IDFactura"::varchar || '-' || COALESCE(i."IDFacturaAduana"::varchar, '') AS "IDFactDUA",
+           i."IDFacturaAduana", im."NumeroDUA", c."NFactura", c."NReferencia", i."Ejercicio", i."Periodo", i."Contabilizado",
+           upper(COALESCE(c."SuFactura", c."NFactura")) AS "NumSerieFacturaEmisor", NULL::varchar AS "NumSerieFacturaEmisorResuFin",
+           to_char(COALESCE(c."SuFechaFactura", c."FechaFactura"), 'DD-MM-YYYY') AS "FechaExpedicionFacturaEmisor",
+           COALESCE(c."IDClaveTipoFactura", 'F1') AS "TipoFactura",
+           CASE WHEN c."IDFacturaRectificada" IS NOT NULL THEN 'I' END AS "TipoFacturaRectificativa",
+           upper(COALESCE(r."SuFactura", r."NFactura")) AS "IDFacturaRectFENS",
+           to_char(COALESCE(r."SuFechaFactura", r."FechaFactura"), 'DD-MM-YYYY') AS "IDFacturaRectFEFE",
+           NULL::numeric AS "BaseRectificada", NULL::numeric AS "CuotaRectificada", NULL::numeric AS "CuotaRecargoRectificado",
+           c."BaseImponible" AS "BaseImponibleA", c."ImpTotal" AS "ImporteTotal", c."ImpIVA" AS "CuotaDeducible",
+           COALESCE(c."IDClaveRegimenEspecial", '01') AS "ClaveREoT", NULL::varchar AS "ClaveREoT1", NULL::varchar AS "ClaveREoT2",
+           NULL::varchar AS "NumRegistroAcuerdoFacturacion", NULL::numeric AS "BaseImponibleACoste",
+           'Factura ' || COALESCE(c."SuFactura", c."NFactura") AS "DescripcionOperacion",
+           to_char(c."FechaOperacion", 'DD-MM-YYYY') AS "FechaOperacion",
+           to_char(COALESCE(c."FechaRegContable", c."FechaFactura"), 'DD-MM-YYYY') AS "FechaRegContable",
+           c."NifEntidad", COALESCE(p."RazonSocial", p."DescProveedor") AS "ContraparteNombreRazon",
+           NULL::varchar AS "ContraparteNIFRepresentante",
+           COALESCE(c."CifProveedor", p."CifProveedor") AS "ContraparteNIF", COALESCE(c."CifProveedor", p."CifProveedor") AS "ContraparteDocumentoID",
+           pa."CodigoISO" AS "ContraparteCodigoISO", NULL::varchar AS "ContraparteClaveIdentificacion",
+           COALESCE(c."CensadoAEAT", true) AS "CensadoAEAT", true AS "NoISP", false AS "ISP"
+    FROM "tbFacturaCompraCabecera" c
+    JOIN "vSIIFRIdentificacion" i ON i."IDFactura" = c."IDFactura"
+    LEFT JOIN "vSIIFRImportacion" im ON im."IDFacturaImportacion" = c."IDFactura"
+    LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor"
+    LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = COALESCE(c."IDPais", p."IDPais")
+    LEFT JOIN "tbFacturaCompraCabecera" r ON r."IDFactura" = c."IDFacturaRectificada"
+    WHERE COALESCE(c."EnviarSII", true);
+-- Its VAT breakdown: each VAT type's rate, base and tax (and equivalence surcharge) of the invoice's bases.
+CREATE OR REPLACE VIEW "vSIIFRDesgloseIVA" AS
+    SELECT b."IDFactura", b."IDTipoIva", t."Factor" AS "TipoImpositivo", b."BaseImponible", b."ImpIva" AS "CuotaSoportada",
+           NULLIF(t."IVARE", 0) AS "TipoRecargoEquivalencia", NULLIF(b."ImpRE", 0) AS "CuotaRecargoEquivalencia",
+           NULL::numeric AS "ImporteCompensacionREAGYP", NULL::numeric AS "PorcentCompensacionREAGYP"
+    FROM "tbFacturaCompraBaseImponible" b
+    LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva";

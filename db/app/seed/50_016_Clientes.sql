@@ -40,3 +40,11 @@ VALUES (160001, 'C016CLI', DATE '2026-08-01', DATE '2026-08-31', DATE '2026-07-3
 INSERT INTO tbpedidoventacabecera (idpedido, npedido, fechapedido, idcliente) VALUES (160001, 'PV016-1', DATE '2026-02-01', 'C016CLI');
 INSERT INTO tbpedidoventalinea (idlineapedido, idpedido, idarticulo, descarticulo, qpedida, qservida, precio, importe, importea, estado)
 VALUES (160001, 160001, 'C016ART', 'Rodamiento de bolas', 75, 0, 20, 1500, 1500, 0);
+
+-- A customer numbered by figures, whose accounts the maintenance makes from its code (prefix 430,
+-- ten digits in exercise 2026: its account is in 51_016_Clientes.sql, after 102 seeds the exercise).
+INSERT INTO tbmaestrocliente (idcliente, desccliente, razonsocial, cifcliente, idmoneda, idpais, activo, facturaelectronica, fechaalta)
+VALUES ('16001', 'Mecanizados Ebro', 'Mecanizados Ebro S.L.', 'B01600004', 'EUR', 'ES', true, 0, DATE '2025-03-01');
+INSERT INTO tbclientedireccion (iddireccion, idcliente, razonsocial, direccion, codpostal, poblacion, provincia, envio, factura, giro,
+                                predeterminadaenvio, predeterminadafactura, predeterminadagiro)
+VALUES (160003, '16001', 'Mecanizados Ebro S.L.', 'Calle del Ebro 1', '50001', 'Zaragoza', 'Zaragoza', true, true, true, true, true, true);

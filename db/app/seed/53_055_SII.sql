@@ -107,3 +107,24 @@ INSERT INTO tbparametro (idparametro, descparametro, valor, tipoparametro) VALUE
 ON CONFLICT DO NOTHING;
 UPDATE tbparametro SET idgrupoparametro = 55 WHERE idparametro IN
     ('SIITAMPAG', 'SIIMODPRU', 'SIIHACIEN', 'SIIAPPFICH', 'SIISNCERT', 'SIISOLCERT', 'SIIFRADUP', 'SIICONTA', 'SIIFERECTI', 'SIIFRRECTI', 'SIISERIEFV');
+-- An issued invoice and a received one of this year to send to the SII (FE / FR), with their VAT
+-- bases, for a Spanish customer and supplier with a valid NIF.
+INSERT INTO tbmaestrocliente (idcliente, desccliente, razonsocial, cifcliente, idpais) VALUES
+    ('C055SII', 'Comercial SII, S.L.', 'Comercial SII, S.L.', 'B55000001', 'ES')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturaventacabecera (idfactura, nfactura, fechafactura, idcliente, cifcliente, razonsocial, idpais, idmoneda, estado,
+                                    enviarsii, idclaveregimenespecial, idclavetipofactura, baseimponible, impiva, imptotal)
+VALUES (55101, 'FV055-E1', date_trunc('year', now()) + interval '20 days', 'C055SII', 'B55000001', 'Comercial SII, S.L.', 'ES', 'EUR', 1,
+        true, '01', 'F1', 100, 21, 121)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturaventabaseimponible (idfactura, idtipoiva, baseimponible, baseimponiblea, factor, impiva, impivaa)
+VALUES (55101, 'V002G', 100, 100, 21, 21, 21)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturacompracabecera (idfactura, nfactura, sufactura, fechafactura, sufechafactura, idproveedor, cifproveedor, idpais,
+                                     idmoneda, estado, enviarsii, idclaveregimenespecial, idclavetipofactura, baseimponible, impiva, imptotal)
+VALUES (55102, 'FC055-R1', 'P-R1', date_trunc('year', now()) + interval '20 days', date_trunc('year', now()) + interval '18 days',
+        'P015PRV', 'B01500001', 'ES', 'EUR', 1, true, '01', 'F1', 200, 42, 242)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturacomprabaseimponible (idfactura, idtipoiva, baseimponible, baseimponiblea, factor, impiva, impivaa)
+VALUES (55102, 'V002G', 200, 200, 21, 42, 42)
+ON CONFLICT DO NOTHING;

@@ -1,0 +1,19 @@
+Partial Public Class OrgEmpresa
+
+    ''' <summary>
+    ''' The chart is dragged with the left button: the point pressed is kept, and each move
+    ''' scrolls the panel by what the mouse moved since.
+    ''' </summary>
+    Private Sub PaintPnl_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PaintPnl.MouseDown
+        mMouseDownPoint = e.Location
+    End Sub
+
+    ''' <summary>Off the boxes the box's tooltip hides; with the left button held the chart is dragged.</summary>
+    Private Sub PaintPnl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PaintPnl.MouseMove
+        Me.lblToolTip.Visible = False
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        PaintPnl.AutoScrollPosition = New Point(mMouseDownPoint.X - e.X - PaintPnl.AutoScrollPosition.X, mMouseDownPoint.Y - e.Y - PaintPnl.AutoScrollPosition.Y)
+        mMouseDownPoint = e.Location
+    End Sub
+
+End Class

@@ -1,0 +1,233 @@
+' 016 Clientes: the customers' maintenance (MntoClientes) opened from its menu item (Maestros >
+' Clientes > MCLIENTE) over the seeded customers C016CLI (an address, article C016ART with its
+' quantity scale, an observation, holidays), C016BLQ (blocked) and 16001 (numbered by figures);
+' the jobs its events carry: the accounts made from the customer's code and their descriptions, the
+' towns' search, the block and group options, and the articles' scales with their editable cells.
+<TestFixture()> Public Class ClientesEventosTests
+
+    <OneTimeSetUp()> Public Sub AbrirSesion()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub CerrarSesion()
+        ShellSession.Close()
+    End Sub
+
+    Private Shared Function Abrir(ByVal id As String) As SimpleMnto
+        Dim form As SimpleMnto = DirectCast(Global.Expertis.ScreenSupport.Pantallas.Abrir("MCLIENTE"), SimpleMnto)
+        form.GotoRecord(id, New StringFilterItem("IDCliente", id))
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Private Shared Function Campo(Of T)(ByVal form As Form, ByVal nombre As String) As T
+        Return Global.Expertis.ScreenSupport.Pantallas.Campo(Of T)(form, nombre)
+    End Function
+
+    ''' <summary>Raises a control's event as the user's action does (OnDoubleClick, OnClick, OnGotFocus...).</summary>
+    Private Shared Sub Evento(ByVal control As Object, ByVal metodo As String, ByVal e As Object)
+        Dim t As Type = control.GetType()
+        Dim m As Reflection.MethodInfo = Nothing
+        Do While m Is Nothing AndAlso t IsNot Nothing
+            m = t.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
+            t = t.BaseType
+        Loop
+        m.Invoke(control, New Object() {e})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Parametro(ByVal id As String, ByVal valor As String) As String
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        Dim dt As DataTable = p.SelOnPrimaryKey(id)
+        Dim antes As String = Nothing
+        If dt.Rows.Count = 0 Then
+            dt = p.AddNew()
+            dt.Rows.Add(dt.NewRow())
+            dt.Rows(0)("IDParametro") = id
+        Else
+            antes = CStr(dt.Rows(0)("Valor") & String.Empty)
+        End If
+        dt.Rows(0)("Valor") = valor
+        p.Update(dt)
+        Return antes
+    End Function
+
+    Private Shared Sub Restaurar(ByVal id As String, ByVal antes As String)
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        If antes Is Nothing Then
+            p.Delete(p.SelOnPrimaryKey(id))
+        Else
+            Parametro(id, antes)
+        End If
+    End Sub
+
+    ' The customer with its address and article; a change of its telephone is saved through the form.
+    <Test()> Public Sub MntoClientesMuestraUnClienteYGuardaUnCambio()
+        Dim form As SimpleMnto = Abrir("C016CLI")
+        Dim c As New Cliente
+        Try
+            Assert.AreEqual("Suministros Norte", form.CurrentRow("DescCliente"))
+            CollectionAssert.AreEqual({"Polígono Norte 4"}, Global.Expertis.ScreenSupport.Pantallas.Columna(Campo(Of Grid)(form, "jngDirecciones"), "Direccion"))
+            CollectionAssert.AreEqual({"C016ART"}, Global.Expertis.ScreenSupport.Pantallas.Columna(Campo(Of Grid)(form, "jngArticulos"), "IDArticulo"))
+
+            form.CurrentRow("Telefono") = "944000999"
+            Global.Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() form.UpdateData())
+
+            Assert.AreEqual("944000999", c.SelOnPrimaryKey("C016CLI").Rows(0)("Telefono"))
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Dim dt As DataTable = c.SelOnPrimaryKey("C016CLI")
+            dt.Rows(0)("Telefono") = "944000016"
+            c.Update(dt)
+        End Try
+    End Sub
+
+    ' With accounting on, a double click on the empty customer account makes it from the prefix and
+    ' the customer's code (430 + 0016001 in ten digits), and its description shows beside it; a
+    ' code cleared clears it.
+    <Test()> Public Sub LaCuentaDelClienteSeHaceDeSuCodigoYMuestraSuDescripcion()
+        Dim contabil As String = Parametro("CONTABIL", "1")
+        Dim prefijo As String = Parametro("CCCLIENTE", "430")
+        Try
+            Dim form As SimpleMnto = Abrir("16001")
+            Dim cuenta As AdvSearch = Campo(Of AdvSearch)(form, "AdvCCCliente")
+            Dim descripcion As Control = Campo(Of Control)(form, "ulCCCliente")
+            Assert.AreEqual(String.Empty, cuenta.Text)
+
+            Global.Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() Evento(cuenta, "OnDoubleClick", EventArgs.Empty))
+
+            Assert.AreEqual("4300016001", cuenta.Text)
+            Assert.AreEqual("Mecanizados Ebro S.L.", descripcion.Text)
+
+            cuenta.Text = String.Empty
+            Application.DoEvents()
+            Assert.AreEqual(String.Empty, descripcion.Text)
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Restaurar("CCCLIENTE", prefijo)
+            Restaurar("CONTABIL", contabil)
+        End Try
+    End Sub
+
+    ' The towns' search offers those of the customer's country; the town chosen brings its postal
+    ' code and province into the customer, which is saved with them.
+    <Test()> Public Sub LaPoblacionElegidaTraeSuCodigoPostalYProvincia()
+        Dim form As SimpleMnto = Abrir("16001")
+        Dim c As New Cliente
+        Try
+            Dim busqueda As Object = Campo(Of Object)(form, "AdvPoblacion")
+            Dim filtro As New AdvSearchFilterEventArgs(New Filter)
+            Evento(busqueda, "OnSetPredefinedFilter", filtro)
+            Assert.AreEqual(1, filtro.Filter.Count)
+            StringAssert.Contains("IDPais", filtro.Filter.Compose(New AdoFilterComposer))
+            StringAssert.Contains("'ES'", filtro.Filter.Compose(New AdoFilterComposer))
+
+            Dim pueblo As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("tbMaestroPoblacion", New StringFilterItem("CodPostal", "48001"))
+            Evento(busqueda, "OnSelectionChanged", New AdvSearchSelectionChangedEventArgs(pueblo))
+
+            Assert.AreEqual("Bilbao", Campo(Of Control)(form, "TxtPoblacion").Text)
+            Assert.AreEqual("48001", Campo(Of Control)(form, "FwiCodigoPostal").Text)
+            Assert.AreEqual("Bizkaia", Campo(Of Control)(form, "fwiProvincia").Text)
+            Global.Expertis.ScreenSupport.Pantallas.Responder(Sub() form.UpdateData(), DialogResult.No)
+            Dim guardado As DataRow = c.SelOnPrimaryKey("16001").Rows(0)
+            Assert.AreEqual("Bilbao", guardado("Poblacion"))
+            Assert.AreEqual("48001", guardado("CodPostal"))
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Dim dt As DataTable = c.SelOnPrimaryKey("16001")
+            dt.Rows(0)("Poblacion") = DBNull.Value
+            dt.Rows(0)("CodPostal") = DBNull.Value
+            dt.Rows(0)("Provincia") = DBNull.Value
+            c.Update(dt)
+        End Try
+    End Sub
+
+    ' Unblocking a customer clears its block's reason and operator, and disables them; the group's
+    ' options show only while a customer group is given.
+    <Test()> Public Sub ElBloqueoYElGrupoGobiernanSusOpciones()
+        Dim form As SimpleMnto = Abrir("C016BLQ")
+        Try
+            Dim motivo As Control = Campo(Of Control)(form, "fwiTexto2")
+            Assert.AreEqual("Facturas impagadas", motivo.Text)
+            Campo(Of System.Windows.Forms.CheckBox)(form, "fwiBloqueado").Checked = False
+            Application.DoEvents()
+            Assert.AreEqual(String.Empty, motivo.Text)
+            Assert.IsFalse(motivo.Enabled)
+
+            Dim grupo As AdvSearch = Campo(Of AdvSearch)(form, "fwiIdGrupoCliente")
+            Dim opcion As Control = Campo(Of Control)(form, "fwiGrupoTarifa")
+            Dim pagina As Control = opcion.Parent
+            Do Until TypeOf pagina Is Janus.Windows.UI.Tab.UITabPage
+                pagina = pagina.Parent
+            Loop
+            Campo(Of Janus.Windows.UI.Tab.UITab)(form, "TabClientes").SelectedTab = DirectCast(pagina, Janus.Windows.UI.Tab.UITabPage)
+            Application.DoEvents()
+            grupo.Text = "C016CLI"
+            Application.DoEvents()
+            Assert.IsTrue(opcion.Visible)
+            grupo.Text = String.Empty
+            Application.DoEvents()
+            Assert.IsFalse(opcion.Visible)
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ' A click on a customer's article shows its quantity scales; a new scale is of that article;
+    ' a saved article's code and its description may not be edited, its customer reference may.
+    <Test()> Public Sub LasEscalasSiguenAlArticuloElegido()
+        Dim form As SimpleMnto = Abrir("C016CLI")
+        Try
+            Dim articulos As Grid = Campo(Of Grid)(form, "jngArticulos")
+            Dim escalas As Grid = Campo(Of Grid)(form, "jngArtLinea")
+            articulos.Row = 0
+            Evento(articulos, "OnClick", EventArgs.Empty)
+            CollectionAssert.AreEqual({"100"}, Global.Expertis.ScreenSupport.Pantallas.Columna(escalas, "QDesde"))
+
+            Evento(escalas, "OnGotFocus", EventArgs.Empty)
+            Assert.AreEqual("C016ART", escalas.Columns("IDArticulo").DefaultValue)
+            Assert.AreEqual("C016CLI", escalas.Columns("IDCliente").DefaultValue)
+
+            For Each columna As String In {"IDArticulo", "DescArticulo"}
+                articulos.Row = 0
+                articulos.CurrentColumn = articulos.RootTable.Columns(columna)
+                articulos.EditMode = Janus.Windows.GridEX.EditMode.EditOn
+                Application.DoEvents()
+                Assert.IsNull(articulos.EditTextBox, columna)
+            Next
+            Global.Expertis.ScreenSupport.Pantallas.Escribir(articulos, 0, "RefCliente", "RB-17")
+            Assert.AreEqual("RB-17", articulos.GetValue("RefCliente"))
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ' A new address defaults to the customer's name and tax number and, the customer having one
+    ' already, is not the default one; a new observation typed in its grid is saved as the customer's.
+    <Test()> Public Sub LasLineasNuevasSonDelCliente()
+        Dim form As SimpleMnto = Abrir("C016CLI")
+        Dim o As New ClienteObservacion
+        Try
+            Dim direcciones As Grid = Campo(Of Grid)(form, "jngDirecciones")
+            Evento(direcciones, "OnGotFocus", EventArgs.Empty)
+            Assert.AreEqual("Suministros Norte S.L.", direcciones.Columns("RazonSocial").DefaultValue)
+            Assert.AreEqual("B01600001", direcciones.Columns("CifCliente").DefaultValue)
+            Assert.AreEqual(False, direcciones.Columns("PredeterminadaEnvio").DefaultValue)
+
+            Dim observaciones As Grid = Campo(Of Grid)(form, "jngObservaciones")
+            Evento(observaciones, "OnGotFocus", EventArgs.Empty)
+            Global.Expertis.ScreenSupport.Pantallas.Escribir(observaciones, -1, "Entidad", "PedidoVentaCabecera")
+            Global.Expertis.ScreenSupport.Pantallas.Escribir(observaciones, observaciones.Row, "Observacion", "Llamar antes de servir.")
+            Global.Expertis.ScreenSupport.Pantallas.Responder(Sub() form.UpdateData(), DialogResult.No)
+
+            Dim dt As DataTable = o.Filter(New StringFilterItem("Observacion", "Llamar antes de servir."))
+            Assert.AreEqual(1, dt.Rows.Count)
+            Assert.AreEqual("C016CLI", dt.Rows(0)("IDCliente"))
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Dim dt As DataTable = o.Filter(New StringFilterItem("Observacion", "Llamar antes de servir."))
+            If dt.Rows.Count > 0 Then o.Delete(dt)
+        End Try
+    End Sub
+
+End Class
