@@ -142,7 +142,7 @@ Partial Public Class MntoTPV
             If Not IsNothing(Params) Then Exit Sub
             ' Other record states leave the header as it is but still reset the rate combo and the
             ' full-return flag below.
-            If RecordsState = RecordsState.New_ OrElse RecordsState = RecordsState.UnModified Then
+            If RecordsState = RecordsState.New_ OrElse RecordsState = RecordsState.UnModified OrElse RecordsState = RecordsState.Initialize Then
 
                 'Creamos un nuevo ticket
                 If MyDataTPV.HeaderNewRow.Rows.Count = 0 Then

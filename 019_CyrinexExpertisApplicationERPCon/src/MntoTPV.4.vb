@@ -512,7 +512,7 @@ Partial Public Class MntoTPV
                 ' The name is compared without regard to case. Only the first button with that
                 ' name is updated.
                 If CType(con, Cyrinex.Expertis.Engine.UI.Button).Name = cnBOTON_NAME_APARCAR Then
-                    Select Case CurrentRow("Aparcado")
+                    Select Case Nz(CurrentRow("Aparcado"), False)
                         Case True
                             CType(con, Cyrinex.Expertis.Engine.UI.Button).Text = "Aparcar"
                         Case False

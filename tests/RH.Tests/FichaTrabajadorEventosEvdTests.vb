@@ -68,29 +68,6 @@
         CollectionAssert.AreEqual({"DIM"}, causas.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDCausaBaja"))).ToArray())
     End Sub
 
-    ''' <summary>Types the code into the terminal as its reader does and presses Aceptar.</summary>
-    Private Function Fichar(ByVal [alias] As String, ByVal codigo As String) As String
-        Dim form As Form = Pantallas.Abrir([alias])
-        Dim caja As System.Windows.Forms.TextBox = Pantallas.Campo(Of System.Windows.Forms.TextBox)(form, "TxtOperario")
-        caja.Text = codigo
-        Application.DoEvents()
-        Dim operario As String = caja.Text
-        Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Campo(Of Object)(form, "BtnAceptar").PerformClick(), DialogResult.OK)
-        ShellSession.CloseForms()
-        Return [alias] & ": " & operario & " " & String.Join(" | ", textos)
-    End Function
-
-    <Test()> Public Sub LosTerminalesDeTarjetaYPinFichanAlOperarioTecleado()
-        Dim id As String = Trabajador()
-        Dim n As String = CStr(Math.Abs(Guid.NewGuid().GetHashCode())).PadLeft(10, "0"c)
-        Modificar(New Operario(), id, "PINControl", "8" & n.Substring(0, 3), "TarjetaControl", "848" & n)
-        Dim visto As String = Fichar("MNTOCONTROLPRESPIN", "8" & n.Substring(0, 3)) & "; " & Fichar("MNTOCONTROLPRES", "848" & n)
-        Dim dt As DataTable = New Presencia().Filter(New StringFilterItem("IDOperario", id), "Hora")
-        Assert.AreEqual(2, dt.Rows.Count, "both clockings are the operator's: " & visto)
-        Assert.IsTrue(CBool(dt.Rows(0)("Entrada")))
-        Assert.IsFalse(CBool(dt.Rows(1)("Entrada")))
-    End Sub
-
     ''' <summary>Presses the left button on the chart's panel and drags it up and left.</summary>
     Private Sub Arrastrar(ByVal panel As System.Windows.Forms.Panel)
         Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance

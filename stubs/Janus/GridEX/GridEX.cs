@@ -279,7 +279,6 @@ namespace Janus.Windows.GridEX
             }
             finally { binding = false; }
             lastRowIndex = dgv.CurrentCell == null ? -1 : dgv.CurrentCell.RowIndex;
-            RaiseSelectionChanged();
             totals.Invalidate();
         }
 
@@ -1230,17 +1229,6 @@ namespace Janus.Windows.GridEX
         protected virtual void OnDeletingRecord(RowActionCancelEventArgs e) { DeletingRecord?.Invoke(this, e); }
         protected virtual void OnRecordsDeleted(EventArgs e) { RecordsDeleted?.Invoke(this, e); }
         protected virtual void OnSelectionChanged(EventArgs e) { SelectionChanged?.Invoke(this, e); }
-        // as the real control, SelectionChanged tells a change of the current row (its position or its record),
-        // not every change of the DataGridView's selection (showing the grid, clicking the current row again)
-        int selectionRow = -1; object selectionItem;
-        internal void RaiseSelectionChanged()
-        {
-            int r = CurrentIndex;
-            object item = r >= 0 && r < bs.Count ? (bs[r] is DataRowView v ? v.Row : bs[r]) : null;
-            if (r == selectionRow && Equals(item, selectionItem)) return;
-            selectionRow = r; selectionItem = item;
-            OnSelectionChanged(EventArgs.Empty);
-        }
         protected virtual void OnCurrentCellChanged(EventArgs e) { CurrentCellChanged?.Invoke(this, e); }
         protected virtual void OnCurrentCellChanging(CurrentCellChangingEventArgs e) { CurrentCellChanging?.Invoke(this, e); }
         protected virtual void OnFormattingRow(RowLoadEventArgs e) { FormattingRow?.Invoke(this, e); }
@@ -1284,7 +1272,7 @@ namespace Janus.Windows.GridEX
             dgv.UserDeletingRow += Dgv_UserDeletingRow;
             // while the current cell moves, the change of selection is told once the move is done (a handler may
             // change the columns, which the move still reads)
-            dgv.SelectionChanged += (s, e) => { if (binding) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else RaiseSelectionChanged(); };
+            dgv.SelectionChanged += (s, e) => { if (binding) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else OnSelectionChanged(EventArgs.Empty); };
             dgv.CurrentCellChanged += Dgv_CurrentCellChanged;
             dgv.RowPrePaint += Dgv_RowPrePaint;
             dgv.CellFormatting += Dgv_CellFormatting;
@@ -1831,7 +1819,7 @@ namespace Janus.Windows.GridEX
                 changingCell++;
                 try { moved = base.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick); }
                 finally { changingCell--; }
-                if (changingCell == 0 && selectionPending) { selectionPending = false; owner.RaiseSelectionChanged(); }
+                if (changingCell == 0 && selectionPending) { selectionPending = false; owner.OnSelectionChanged(EventArgs.Empty); }
                 return moved;
             }
             internal bool BaseProcessDialogKey(Keys keyData) { return base.ProcessDialogKey(keyData); }
