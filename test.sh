@@ -7,7 +7,9 @@ dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
 # Each test assembly runs in a process of its own, as each family's screens would in a session of
 # their own: no Shell, timer or shared state of one family's tests reaches another's. The closing
 # line adds up the assemblies' own closing lines.
-run() { if command -v xvfb-run >/dev/null; then xvfb-run -a mono bin/TestRunner.exe "$1"; else mono bin/TestRunner.exe "$1"; fi; }
+# An assembly that runs past 20 minutes (a window left waiting) is stopped: its log so far is printed
+# and it counts as failed.
+run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 1200 mono bin/TestRunner.exe "$1"; else timeout -k 30 1200 mono bin/TestRunner.exe "$1"; fi; }
 passed=0; failed=0
 for t in bin/*.Tests.dll; do
   log=$(mktemp)

@@ -11,6 +11,8 @@ Public NotInheritable Class Agencia
     Public ReadOnly Servidor As ServidorEmcs
     Private ReadOnly mCarpeta As String
     Private mCertificado As X509Certificate2
+    ''' <summary>Why Mono here does not take the test certificate as valid, or Nothing.</summary>
+    Public ReadOnly SinConfianza As String
 
     Public Sub New(Optional ByVal conCertificado As Boolean = False)
         Servidor = New ServidorEmcs()
@@ -29,6 +31,7 @@ Public NotInheritable Class Agencia
         If conCertificado Then
             mCertificado = CertificadoPrueba.Crear("B00000071", "Bodegas Prueba EMCS")
             CertificadoPrueba.Instalar(mCertificado)
+            SinConfianza = CertificadoPrueba.SinConfianza(mCertificado)
             param.EMCSActualizarSerialNumberCertificate(mCertificado.SerialNumber)
         End If
     End Sub

@@ -20,6 +20,9 @@ Imports Cyrinex.Expertis.Engine.UI
     ' The screen's actions send the e-DA shown (signed with the user's certificate) and then its
     ' cancellation; the agency registers both and the screen shows the reference code it gave.
     <Test()> Public Sub BdgMntoDAASEnviaElDAAIntracomunitarioYDespuesSuAnulacion()
+        ' The screen takes the certificate only among the ones Mono validates; where it doesn't, it
+        ' would ask through Windows' picker, which Mono lacks.
+        If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
         Dim id As Guid = Agencia.NuevoDAA("DAA025-T1")
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
         Try

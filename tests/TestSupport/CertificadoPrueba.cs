@@ -65,6 +65,29 @@ namespace Expertis.TestSupport
             File.WriteAllText(ruta, "-----BEGIN CERTIFICATE-----\n" + Convert.ToBase64String(c.RawData, Base64FormattingOptions.InsertLineBreaks) + "\n-----END CERTIFICATE-----\n");
         }
 
+        /// <summary>
+        /// Why the program's search by serial number among the valid certificates of the user's
+        /// personal store would not find this one on this machine (the chain's status and the trust
+        /// file), or null when it finds it.
+        /// </summary>
+        public static string SinConfianza(X509Certificate2 c)
+        {
+            var s = new X509Store(StoreName.My, StoreLocation.CurrentUser);
+            s.Open(OpenFlags.ReadOnly);
+            try
+            {
+                if (s.Certificates.Find(X509FindType.FindBySerialNumber, c.SerialNumber, true).Count > 0) return null;
+            }
+            finally { s.Close(); }
+            using (var chain = new X509Chain())
+            {
+                chain.Build(c);
+                var estado = new System.Collections.Generic.List<string>();
+                foreach (var x in chain.ChainStatus) estado.Add(x.Status + " " + x.StatusInformation.Trim());
+                return string.Join("; ", estado) + " (" + RutaConfianza(c) + ")";
+            }
+        }
+
         /// <summary>Undoes <see cref="Instalar"/>.</summary>
         public static void Quitar(X509Certificate2 c)
         {
