@@ -7,13 +7,16 @@ dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
 # Each test assembly runs in a process of its own, as each family's screens would in a session of
 # their own: no Shell, timer or shared state of one family's tests reaches another's. The closing
 # line adds up the assemblies' own closing lines.
-# An assembly that runs past 20 minutes (a window left waiting) is stopped: its log so far is printed
+# An assembly that runs past 10 minutes (a window left waiting) is stopped: its log so far is printed
 # and it counts as failed.
-run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 1200 mono bin/TestRunner.exe "$1"; else timeout -k 30 1200 mono bin/TestRunner.exe "$1"; fi; }
+run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 600 mono bin/TestRunner.exe "$1"; else timeout -k 30 600 mono bin/TestRunner.exe "$1"; fi; }
 passed=0; failed=0
 for t in bin/*.Tests.dll; do
   log=$(mktemp)
   run "$t" > "$log" 2>&1 || true
+  # Mono's System.Drawing (libgdiplus) now and then frees a font twice from the finalizer thread; Mono
+  # then stops in its crash report until the timeout. Such a run is printed and the assembly run again.
+  if grep -q "^Got a SIG" "$log"; then cat "$log"; echo "$t: Mono crashed in native code, run again" >&2; run "$t" > "$log" 2>&1 || true; fi
   cat "$log"
   read -r p f < <(sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1 \2/p' "$log" | tail -1) || true
   rm -f "$log"

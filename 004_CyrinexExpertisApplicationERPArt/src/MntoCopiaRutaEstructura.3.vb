@@ -253,7 +253,6 @@ Partial Public Class MntoCopiaRutaEstructura
                                  , ByVal blnPintarNodoEstructura As Boolean _
                                  , Optional ByVal oNode As TreeNode = Nothing)
         Dim strTextoNodoEstructura As String
-        Dim bnArticuloEstructura As Business.Negocio.ArticuloEstructura
         Dim dtEstructuras As DataTable
         Dim oBE As Engine.BE.DataEngine
         Dim dtComponentes As DataTable
@@ -261,8 +260,7 @@ Partial Public Class MntoCopiaRutaEstructura
         Dim drComponente As DataRow
 
         f.Add(New Engine.StringFilterItem("IDArticulo", strIDArticuloPadre))
-        bnArticuloEstructura = New Business.Negocio.ArticuloEstructura
-        dtEstructuras = bnArticuloEstructura.Filter(f)
+        dtEstructuras = New Engine.BE.DataEngine().Filter("vFrmCopiaEstructuraArticulo", f)
         If Not dtEstructuras Is Nothing AndAlso dtEstructuras.Rows.Count > 0 Then
             oBE = New Engine.BE.DataEngine
             For Each drEstructura In dtEstructuras.Rows

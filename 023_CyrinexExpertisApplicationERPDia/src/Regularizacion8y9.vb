@@ -164,9 +164,9 @@ Public Class Regularizacion8y9
   Private Sub Regularizacion8y9_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     If Not Me.DesignMode Then
       Me.LoadFormActions()
-      Me.LoadFormParams()
       Me.LoadERPData()
       Me.LoadFormData()
+      Me.LoadFormParams()
       Me.Export.Enabled = Janus.Windows.UI.InheritableBoolean.True
       Me.ExecuteActions.Enabled = Janus.Windows.UI.InheritableBoolean.True
       Me.EnabledAccionContabilizar(False)

@@ -108,6 +108,11 @@ Partial Public Class MntoFichaTrabajador
         End If
     End Sub
 
+    ''' <summary>The Social Security contract types offered are those in force (Vigente, as their master marks them).</summary>
+    Protected Overridable Sub advIDContratoSS_SetPredefinedFilter(ByVal sender As Object, ByVal e As AdvSearchFilterEventArgs) Handles advIDContratoSS.SetPredefinedFilter
+        e.Filter.Add(New BooleanFilterItem("Vigente", True))
+    End Sub
+
     ''' <summary>The Social Security contract's rule fills its description; an empty one clears it.</summary>
     Protected Overridable Sub advIDContratoSS_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles advIDContratoSS.Validated
         If Engine.Length(advIDContratoSS.Text) = 0 Then AsignarDescripcionContrato("DescContratoSS", DBNull.Value, ulDescContratoSS)

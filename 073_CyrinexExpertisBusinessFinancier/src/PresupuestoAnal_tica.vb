@@ -99,7 +99,7 @@ Public Class Regularizacion8y9
 
     <Task()> Public Shared Sub ValidarCuentasObligatorias(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        If Length(data("CCOrigen")) = 0 OrElse Length(data("CCDestino")) = 0 Then ApplicationService.GenerateError("Las Cuentas Contables de Origen y Destino son obligatorias")
+        If Length(data("IDCCOrigen")) = 0 OrElse Length(data("IDCCDestino")) = 0 Then ApplicationService.GenerateError("Las Cuentas Contables de Origen y Destino son obligatorias")
 
     End Sub
 
@@ -111,14 +111,14 @@ Public Class Regularizacion8y9
 
         ' The account is looked up by code alone, without the fiscal year, so a match in any year
         ' passes.
-        f.Add(New StringFilterItem("IDCContable", data("CCOrigen")))
+        f.Add(New StringFilterItem("IDCContable", data("IDCCOrigen")))
         dt = oPlanContable.Filter(f)
         If IsNothing(dt) OrElse dt.Rows.Count = 0 Then ApplicationService.GenerateError("La Cuenta de Origen no existe")
 
         ' The filter object is reused, so it must be cleared or the destination lookup would also
         ' require the origin code.
         f.Clear()
-        f.Add(New StringFilterItem("IDCContable", data("CCDestino")))
+        f.Add(New StringFilterItem("IDCContable", data("IDCCDestino")))
         dt = oPlanContable.Filter(f)
         If IsNothing(dt) OrElse dt.Rows.Count = 0 Then ApplicationService.GenerateError("La Cuenta de Destino no existe")
 
@@ -129,9 +129,9 @@ Public Class Regularizacion8y9
         ' Only new rows are checked, so editing an existing row never re-runs the duplicate test.
         If data.RowState = DataRowState.Added Then
             Dim oR89 As New Regularizacion8y9
-            ' The origin account is the primary key, so each origin account can appear in only one
-            ' pair.
-            Dim dt As DataTable = oR89.SelOnPrimaryKey(data("CCOrigen"))
+            ' The year and origin account are the primary key, so each origin account can appear in
+            ' only one pair of the year.
+            Dim dt As DataTable = oR89.SelOnPrimaryKey(data("IDEjercicio"), data("IDCCOrigen"))
             If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then ApplicationService.GenerateError("La Cuenta de Origen ya existe en la lista actual")
         End If
 

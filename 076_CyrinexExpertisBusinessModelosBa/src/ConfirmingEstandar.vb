@@ -165,7 +165,7 @@ Public Class ConfirmingEstandar
 
             lsLinea += ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(CStr(Nz(drPago("SuFactura"), String.Empty)), 20, True, False), services)
             ' The sign is "+" only for amounts above zero, so a zero amount is written with "-".
-            lsLinea += ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(CStr(Nz(IIf(Nz(drPago("ImpVencimientoA"), 0) > 0, "+", "-"), String.Empty)), 1, True, False), services)
+            lsLinea += ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(CStr(Nz(IIf(Nz(drPago("ImpVencimientoA"), 0) > 0, "+", "-"), String.Empty)), 1, False, False), services)
             ' The amount is written without its sign, in cents, with no decimals. For example,
             ' -123.45 becomes 12345 in a 15-character field, and the sign goes in the previous
             ' field.

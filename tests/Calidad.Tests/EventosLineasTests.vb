@@ -1,5 +1,6 @@
-' The events of the work order's line grids (041 MntoOT) and of the supplier incident's actions grid
-' (011 MntoIncidenciaProveedor), each screen opened from its menu item in the fixture's Shell session.
+' The events of the work order's line grids (041 MntoOT) and of the supplier incident (011
+' MntoIncidenciaProveedor: a new incident, its actions grid), each screen opened from its menu item in
+' the fixture's Shell session.
 <TestFixture()> Public Class EventosLineasTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -133,6 +134,20 @@
         Dim compuesto As String = e.Filter.Compose(New AdoFilterComposer)
         StringAssert.Contains("Externo", compuesto)
         StringAssert.Contains("MNTPROV", compuesto)
+    End Sub
+
+    ''' <summary>
+    ''' A new incident added while the actions page is shown starts on its detail page, with no costs.
+    ''' </summary>
+    <Test()> Public Sub UnaIncidenciaNuevaEmpiezaEnSuDetalleSinCostes()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MCINCEXT"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {"INC000900"})
+        Application.DoEvents()
+        Dim paginas As Tab = Pantallas.Control(Of Tab)(form, "TbcIncidencia")
+        paginas.SelectedIndex = 4
+        Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "NewRow"))
+        Assert.AreEqual("TabPagepicDetalle", paginas.SelectedTab.Name)
+        Assert.AreEqual(0.0, CDbl(Pantallas.Control(Of NumericTextBox)(form, "NtbTotalGasto").Value))
     End Sub
 
     ''' <summary>

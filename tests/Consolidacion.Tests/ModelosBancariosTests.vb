@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Business.ModelosBancarios
 
 ' 076 ModelosBancarios: the remittance's bank file (Norma 19, Fichero58) generated from a remittance
-' and read back by its fixed positions.
+' and read back by its fixed positions; a payment remittance's confirming file.
 <TestFixture()> Public Class ModelosBancariosTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -71,6 +71,45 @@ Imports Cyrinex.Expertis.Business.ModelosBancarios
                 AdminData.Execute("UPDATE tbClienteBanco SET NCuenta = '0000012345' WHERE IDClienteBanco = 95801", ExecuteCommand.ExecuteNonQuery, False)
             End Using
         End Try
+    End Sub
+
+    ' The confirming file of a payment remittance through 076's dispatcher: the own bank BCONF asks
+    ' for the standard format (TipoConfirming 0). Records of 249 positions: the header, the ordering
+    ' party, records 3 to 6 for each payment and the closing count and total in cents.
+    <Test()> Public Sub ElConfirmingSaleEnElFormatoDelBancoPropio()
+        Dim datos As New DataFicheros With {.IDProcess = Guid.NewGuid, .IDBancoPropio = "BCONF",
+                                            .TipoConfirming = Cyrinex.Expertis.Business.BusinessEnum.enumFichRemesaPago.ConfirmingFraPorVencer}
+        Using Expertis.TestSupport.TestSession.EnterCall()
+            AdminData.Execute(String.Format("INSERT INTO xNumericCheck (IdProcess, IdEnlace) VALUES ('{0}', 958021), ('{0}', 958022)", datos.IDProcess), ExecuteCommand.ExecuteNonQuery, False)
+        End Using
+        Dim dt As DataTable
+        Try
+            dt = ExpertisApp.ExecuteTask(Of DataFicheros, DataTable)(AddressOf FicheroConfirming.GenerarFicheroConfirming, datos)
+        Finally
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                AdminData.Execute(String.Format("DELETE FROM xNumericCheck WHERE IdProcess = '{0}'", datos.IDProcess), ExecuteCommand.ExecuteNonQuery, False)
+            End Using
+        End Try
+        Dim lineas As List(Of String) = (From r As DataRow In dt.Rows Select CStr(r("Linea"))).ToList()
+        Assert.AreEqual("12345634567", String.Concat(From l In lineas Select l(0)))
+        For Each l As String In lineas
+            Assert.AreEqual(249, l.Length, l)
+        Next
+        ' The header: the company, the remittance's date, the bank's confirming customer code, the
+        ' currency, invoices due (1) and the remittance.
+        Assert.AreEqual("Empresa", lineas(0).Substring(1, 50).TrimEnd())
+        Assert.AreEqual("20240502", lineas(0).Substring(74, 8))
+        Assert.AreEqual("CONF000123", lineas(0).Substring(82, 20).TrimEnd())
+        Assert.AreEqual("EUR1", lineas(0).Substring(136, 4))
+        Assert.AreEqual("95802", lineas(0).Substring(140, 30).TrimEnd())
+        ' Each payment: the beneficiary and its tax id, then the invoice (its symbols dropped), the sign,
+        ' the amount in cents and the invoice's and due dates.
+        Assert.AreEqual("Suministros Confirming SL", lineas(2).Substring(1, 70).TrimEnd())
+        Assert.AreEqual("B87654321", lineas(2).Substring(71, 20).TrimEnd())
+        Dim importes = (From l In lineas Where l.StartsWith("6") Select l.Substring(1, 52)).ToList()
+        CollectionAssert.AreEquivalent({"FC761               +0000000001210502024041020240610",
+                                        "FC762               +0000000000300002024042020240620"}, importes)
+        Assert.AreEqual("000000000002000000000151050", lineas.Last().Substring(1, 27))
     End Sub
 
 End Class

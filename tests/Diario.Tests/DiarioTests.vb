@@ -1,8 +1,8 @@
 ' 023 Diario: the journal screens (Contabilidad > Diario, Plan Contable, Consultas, Balances,
 ' Presupuestos, Conciliación Bancaria, Consolidación) opened from their seeded menu items on the
 ' seeded year DIA24; then the accounting flow they rest on: a predefined entry simulated and posted,
-' the trial balance, the result regularisation, the renumbering of entries and the bank statement
-' header check of the reconciliation.
+' the trial balance, the result and groups 8 and 9 regularisations, the renumbering of entries and
+' the bank statement header check of the reconciliation.
 <TestFixture()> Public Class DiarioTests
 
     Private Const Ejercicio As String = "DIA24"
@@ -128,6 +128,52 @@
                               New DiarioContable.DataRenumerarAsientos(Ejercicio, 50, 1, "NAsiento"))
         End Try
         Assert.AreEqual(2, Apuntes(1).Rows.Count)
+    End Sub
+
+    ' The groups 8 and 9 regularisation (REG89), opened as the journal opens it on the year DIA89:
+    ' the calculation shows each origin account's balance, and the posting (answering that the
+    ' zero balance of 802 is not posted) makes one entry per balance that takes it to 133.
+    <Test()> Public Sub LaRegularizacionDeLosGrupos8y9LlevaSusSaldosALaCuentaDestino()
+        Dim ht As New Hashtable
+        ht("IDEjercicio") = "DIA89"
+        Dim form As FormBase = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("REG89", Nothing, ht, Nothing))
+        Try
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Cálculo Regularización", Function(f, t) DialogResult.Yes)
+            Assert.AreEqual("Proceso finalizado.", textos.Last())
+            Dim calculo As DataTable = CType(Pantallas.Campo(Of GridEX)(form, "Grid").DataSource, DataTable)
+            Assert.AreEqual(300, CDbl(calculo.Select("IDCCOrigen = '800000001'")(0)("SaldosInicialesA")), 0.001)
+            Assert.AreEqual(-500, CDbl(calculo.Select("IDCCOrigen = '900000001'")(0)("SaldosInicialesA")), 0.001)
+            Assert.AreEqual(0, CDbl(calculo.Select("IDCCOrigen = '802000001'")(0)("SaldosInicialesA")), 0.001)
+
+            textos = Pantallas.Accion(form, "Contabilizar Regularización", Function(f, t) DialogResult.Yes)
+            StringAssert.Contains("Saldos Iniciales y Finales a 0", textos.First())
+            Dim f89 As New Filter
+            f89.Add(New StringFilterItem("IDEjercicio", "DIA89"))
+            f89.Add(New NumberFilterItem("IDTipoApunte", Cyrinex.Expertis.Business.BusinessEnum.enumDiarioTipoApunte.AsientoDeRegularizacionDeGrupos8y9))
+            Dim lineas As DataTable = New DiarioContable().Filter(f89)
+            Assert.AreEqual(2, lineas.AsEnumerable.Select(Function(r) r("NAsiento")).Distinct.Count)
+            Assert.AreEqual(-200, lineas.Select("IDCContable = '133000001'").Sum(Function(r) CDbl(r("ImpApunteA"))), 0.001)
+            Assert.AreEqual(-300, CDbl(lineas.Select("IDCContable = '800000001'")(0)("ImpApunteA")), 0.001)
+        Finally
+            ExpertisApp.ExecuteTask(Of String, Boolean)(AddressOf DiarioContable.DeshacerAsientoRegularizacionGrupo8y9, "DIA89")
+        End Try
+    End Sub
+
+    ' A pair whose origin account the year already regularises is refused; a destination account
+    ' missing from the year's chart stops the posting and is named.
+    <Test()> Public Sub LaRegularizacionDe8y9RechazaOrigenRepetidoYDestinoInexistente()
+        Dim bo As New Regularizacion8y9
+        Dim dt As DataTable = bo.AddNewForm()
+        dt.Rows(0)("IDEjercicio") = "DIA89" : dt.Rows(0)("IDCCOrigen") = "800000001" : dt.Rows(0)("IDCCDestino") = "133000001"
+        StringAssert.Contains("ya existe", Assert.Catch(Sub() bo.Validate(dt)).Message)
+
+        Dim calculo As DataTable = ExpertisApp.ExecuteTask(Of Regularizacion8y9.DataRegularizacion, DataTable)(AddressOf Regularizacion8y9.Regularizacion,
+                                       New Regularizacion8y9.DataRegularizacion With {.IDEjercicio = "DIA89", .Fecha = CDate("2024-12-31")})
+        calculo.Rows(0)("IDCCDestino") = "139999999"
+        Dim check As Regularizacion8y9.DataComprobarCContablesDestino = Regularizacion8y9.ComprobarCContablesDestino(New Regularizacion8y9.DataComprobarCContablesDestino("DIA89", calculo))
+        Assert.IsFalse(check.OK)
+        StringAssert.Contains("139999999", check.MensajeError)
     End Sub
 
     ' The reconciliation reads a statement file only when its account header (record 11) is of an

@@ -1,7 +1,7 @@
-' 021 ControlPresencia: the simple clock terminal opened from its menu item (Recursos humanos >
-' Control de presencia, MNTOCONTROLPRESSEN): an operator identified by PIN clocks in, then by card
-' clocks out, and the records are kept through 069's ControlPresencia. The test clocks a new employee
-' of its own.
+' 021 ControlPresencia: the clock terminals opened from their menu items (Recursos humanos >
+' Control de presencia): on the simple one (MNTOCONTROLPRESSEN), and on the card and PIN ones, an
+' operator identified by PIN or card clocks in, then out, and the records are kept through 069's
+' ControlPresencia. Each test clocks a new employee of its own.
 <TestFixture()> Public Class ControlPresenciaTerminalesRhhTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -50,6 +50,18 @@
         Dim dt As DataTable = New Presencia().Filter(New StringFilterItem("IDOperario", id), "Hora")
         Assert.AreEqual(2, dt.Rows.Count)
         Assert.IsFalse(CBool(dt.Rows(1)("Entrada")), "the second record of the day is the exit")
+    End Sub
+
+    ''' <summary>The card terminal and the PIN terminal clock the operator typed, not the first of their list.</summary>
+    <Test()> Public Sub LosTerminalesDeTarjetaYPinFichanAlOperarioTecleado()
+        Dim pin As String = Nothing, tarjeta As String = Nothing
+        Dim id As String = Empleado(pin, tarjeta)
+        Fichar("MNTOCONTROLPRES", tarjeta)
+        AssertEntrada(id)
+        Fichar("MNTOCONTROLPRESPIN", pin)
+        Dim dt As DataTable = New Presencia().Filter(New StringFilterItem("IDOperario", id), "Hora")
+        Assert.AreEqual(2, dt.Rows.Count)
+        Assert.IsFalse(CBool(dt.Rows(1)("Entrada")))
     End Sub
 
 End Class

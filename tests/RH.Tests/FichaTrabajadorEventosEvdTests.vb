@@ -1,8 +1,7 @@
 ' 054 RH, the events of the employee file's contract (its lookups narrowed to the contract's company
-' and showing their descriptions, the causes of leave of the type chosen), the organisation charts
-' dragged with the mouse, and 021's card and PIN clock terminals clocking the operator typed (the
-' Janus stand-in tells SelectionChanged when the current row changes). Each test makes its own
-' employee and contract (Datos).
+' or to the Social Security contract types in force, and showing their descriptions, the causes of
+' leave of the type chosen) and the organisation charts dragged with the mouse. Each test makes its
+' own employee and contract (Datos).
 <TestFixture()> Public Class FichaTrabajadorEventosEvdTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -54,6 +53,19 @@
         Assert.AreEqual("Auxiliar", Etiqueta(form, "ulDescCategoria"))
         Pantallas.SinMensajes(Sub() form.UpdateData())
         Assert.AreEqual("Auxiliar", FilaContrato(c)("DescCategoria"))
+    End Sub
+
+    <Test()> Public Sub ElContratoSSOfreceSoloLosTiposVigentes()
+        Dim id As String = Trabajador()
+        Contrato(id, #1/2/2024#)
+        Dim derogado As String = NuevoCodigo("S", 6)
+        Insertar(New RHContratoSS(), "IDContratoSS", derogado, "DescContratoSS", "Derogado", "Vigente", False)
+        Dim form As SimpleMnto = Ficha(id)
+
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() Busqueda(form, "advIDContratoSS").Text = derogado, DialogResult.OK)
+        StringAssert.StartsWith("No se ha encontrado el valor", String.Join(" | ", textos), "a type not in force is not found")
+        Pantallas.SinMensajes(Sub() Busqueda(form, "advIDContratoSS").Text = "401")
+        Assert.AreEqual("Obra o servicio", Busqueda(form, "advIDContratoSS").SelectedRow()("DescContratoSS"))
     End Sub
 
     <Test()> Public Sub LaBajaOfreceLasCausasDeSuTipo()

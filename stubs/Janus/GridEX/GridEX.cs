@@ -1272,7 +1272,7 @@ namespace Janus.Windows.GridEX
             dgv.UserDeletingRow += Dgv_UserDeletingRow;
             // while the current cell moves, the change of selection is told once the move is done (a handler may
             // change the columns, which the move still reads)
-            dgv.SelectionChanged += (s, e) => { if (binding) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else OnSelectionChanged(EventArgs.Empty); };
+            dgv.SelectionChanged += (s, e) => { if (binding || dgv.creatingHandle) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else OnSelectionChanged(EventArgs.Empty); };
             dgv.CurrentCellChanged += Dgv_CurrentCellChanged;
             dgv.RowPrePaint += Dgv_RowPrePaint;
             dgv.CellFormatting += Dgv_CellFormatting;
@@ -1812,6 +1812,10 @@ namespace Janus.Windows.GridEX
             protected override bool ProcessDialogKey(Keys keyData) { return owner.RouteDialogKey(keyData); }
             internal int changingCell;
             internal bool selectionPending;
+            // Mono's grid binds its rows again when its window is made (the grid first shown): the real control's
+            // current row doesn't change then, so no change of selection is told
+            internal bool creatingHandle;
+            protected override void OnHandleCreated(EventArgs e) { creatingHandle = true; try { base.OnHandleCreated(e); } finally { creatingHandle = false; } }
             protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
             {
                 if (!owner.BeforeCurrentCellChange(CurrentCellAddress.Y, rowIndex)) return false;

@@ -1,0 +1,108 @@
+' 004 MntoCopiaRutaEstructura (Maestros > Artículos), on the rows of
+' db/app/seed/53_004_CopiaRutaEstructura.sql: the screen opened from its menu item copies a
+' structure of another item by dropping it on the item's structures, shows where a component is
+' used, and replaces a component by its substitute in the structures of the parents marked; a
+' substitute a structure already holds is refused.
+<TestFixture()> Public Class CopiaRutaEstructuraTests
+
+    Private form As SimpleMnto
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+        Mensajes.Iniciar()
+        form = DirectCast(ShellSession.OpenProgram("MCOPIARUTAESTR"), SimpleMnto)
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.CloseForms()
+        Mensajes.Parar()
+        ShellSession.Close()
+    End Sub
+
+    <SetUp()> Public Sub Preparar()
+        Mensajes.Textos.Clear()
+        Mensajes.Respuesta = DialogResult.OK
+    End Sub
+
+    <Test()> Public Sub CopiarEstructuraSoltandolaEnElArticuloLaCopiaEntera()
+        Try
+            form.NavigateToPrimaryKey(New Object() {"C4-MESA2"})
+            Pestaña("CopiaEstructuras")
+            Pantallas.Control(Of AdvSearch)(form, "AdvArticuloOrigenEstructura").Value = "C4-MESA"
+            Dim origen As TreeNode = Pantallas.Control(Of TreeView)(form, "tvwCopiarEstructura").Nodes(0)
+            Dim destino As TreeView = Pantallas.Control(Of TreeView)(form, "tvwEstructuras")
+            Dim punto As Drawing.Point = destino.PointToScreen(New Drawing.Point(5, 5))
+            Dim args As New DragEventArgs(New DataObject(origen.Tag), 0, punto.X, punto.Y, DragDropEffects.All, DragDropEffects.Copy)
+            GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(destino, New Object() {args})
+            Application.DoEvents()
+
+            Assert.AreEqual(1, destino.Nodes.Count)
+            StringAssert.StartsWith("E1 -> Estructura principal", destino.Nodes(0).Text)
+            Assert.AreEqual(2, destino.Nodes(0).Nodes.Count)
+            Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO"}, Componentes(New Estructura(), "C4-MESA2"))
+            Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO"}, Componentes(New ArticuloEstructura(), "C4-MESA2"))
+        Finally
+            For Each bo As BusinessHelper In New BusinessHelper() {New Estructura(), New ArticuloEstructura()}
+                Dim dt As DataTable = bo.Filter(New StringFilterItem("IDArticulo", "C4-MESA2"))
+                If dt.Rows.Count > 0 Then bo.Delete(dt)
+            Next
+        End Try
+    End Sub
+
+    <Test()> Public Sub LaImplosionMuestraDondeSeUsaElComponente()
+        form.NavigateToPrimaryKey(New Object() {"C4-MESA"})
+        Pestaña("Implosion")
+        Pantallas.Control(Of AdvSearch)(form, "AdvArticuloOrigenImplosion").Value = "C4-PATA"
+        Dim raiz As TreeNode = Pantallas.Control(Of TreeView)(form, "trwImplosion").Nodes(0)
+        StringAssert.StartsWith("C4-PATA", raiz.Text)
+        Assert.AreEqual(1, raiz.Nodes.Count)
+        StringAssert.StartsWith("C4-MESA -> Mesa de comedor", raiz.Nodes(0).Text)
+    End Sub
+
+    <Test()> Public Sub SustituirUnComponenteLoCambiaEnLasEstructurasMarcadas()
+        Try
+            form.NavigateToPrimaryKey(New Object() {"C4-MESA"})
+            Pestaña("SustituirComponente")
+            Pantallas.Control(Of AdvSearch)(form, "advComponenteAnterior").Value = "C4-TABLERO"
+            Pantallas.Control(Of AdvSearch)(form, "advComponenteNuevo").Value = "C4-TABLERO2"
+            Dim grid As Grid = Pantallas.Control(Of Grid)(form, "GridSustitucionComp")
+            Assert.AreEqual(1, DirectCast(grid.DataSource, DataTable).Select("IDArticulo = 'C4-MESA'").Length)
+            grid.CheckAllRecords()
+            form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Sustituir Componente").ActionSub.Invoke()
+            Application.DoEvents()
+
+            Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO2"}, Componentes(New Estructura(), "C4-MESA"))
+            Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO2"}, Componentes(New ArticuloEstructura(), "C4-MESA"))
+        Finally
+            For Each bo As BusinessHelper In New BusinessHelper() {New Estructura(), New ArticuloEstructura()}
+                Dim dt As DataTable = bo.Filter(New StringFilterItem("IDComponente", "C4-TABLERO2"))
+                For Each dr As DataRow In dt.Rows
+                    dr("IDComponente") = "C4-TABLERO"
+                Next
+                bo.Update(dt)
+            Next
+        End Try
+    End Sub
+
+    <Test()> Public Sub LaSustitucionNoPoneElSustitutoDondeYaEsta()
+        Dim args As New Estructura.DatosSustComp
+        args.IDComponenteAnterior = "C4-TABLERO"
+        args.IDComponenteNuevo = "C4-PATA"
+        args.DtMarcados = New BE.DataEngine().Filter("vFrmMntoSustituirComponente", New StringFilterItem("IDComponente", "C4-TABLERO"))
+        Dim res As DataTable = Estructura.SustituirComponente(args, Nothing)
+        Assert.IsFalse(CBool(res.Rows(0)("Sustituido")))
+        StringAssert.Contains("ya contiene", CStr(res.Rows(0)("MensajeError")))
+        Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO"}, Componentes(New Estructura(), "C4-MESA"))
+    End Sub
+
+    Private Sub Pestaña(ByVal clave As String)
+        Dim tab As Cyrinex.Expertis.Engine.UI.Tab = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.Tab)(form, "Tab1")
+        tab.SelectedTab = tab.TabPages(clave)
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Componentes(ByVal bo As BusinessHelper, ByVal articulo As String) As String()
+        Return bo.Filter(New StringFilterItem("IDArticulo", articulo), "IDComponente").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDComponente"))).ToArray()
+    End Function
+
+End Class
