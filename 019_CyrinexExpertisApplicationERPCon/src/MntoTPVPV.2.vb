@@ -398,9 +398,9 @@ Partial Public Class MntoTPVPV
     End Sub
 
     Protected Overridable Sub Action_NuevaVenta()
-        ' A new sale is only started from the Cancel or Modified records state; in any other state
-        ' only the focus moves.
-        If Me.RecordsState = UI.RecordsState.Cancel OrElse Me.RecordsState = UI.RecordsState.Modified Then
+        ' A new sale is only started with no record (Initialize), or from the Cancel or Modified
+        ' records state; in any other state only the focus moves.
+        If Me.RecordsState = UI.RecordsState.Cancel OrElse Me.RecordsState = UI.RecordsState.Modified OrElse Me.RecordsState = UI.RecordsState.Initialize Then
             Me.NewRow.InvokeOnClick()
             Dim odata As New DataNuevaVenta(Me.CurrentData.Copy(), mDatosInicio.IDCentroGestion, mDatosInicio.IDMaquina, mDatosInicio.IDVendedor)
 

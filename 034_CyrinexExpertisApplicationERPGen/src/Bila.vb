@@ -83,7 +83,7 @@ Public Class Bila
         Dim Buttons As Integer = CInt(MessageBoxButtons.YesNo)
         Dim Icon As Integer = CInt(MessageBoxIcon.Question)
 
-        If ExpertisApp.GenerateMessage(MensajeGeneracion, Buttons, Icon, vbCrLf) = Windows.Forms.DialogResult.Yes Then
+        If ExpertisApp.GenerateMessage(MensajeGeneracion, CType(Buttons, MessageBoxButtons), CType(Icon, MessageBoxIcon), vbCrLf) = Windows.Forms.DialogResult.Yes Then
 
             Dim fichero As String = Path.Combine(lineaDeclaracion("RutaFichero"), lineaDeclaracion("NombreFichero"))
 

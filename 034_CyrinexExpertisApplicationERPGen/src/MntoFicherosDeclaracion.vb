@@ -412,7 +412,7 @@ Public Class MntoFicherosDeclaracion
                             ' The report name comes from the Modelo column of the first parameter
                             ' row: "320" selects report 320G and "330" selects 330G. Any other
                             ' value keeps the report already loaded.
-                            Dim ModeloAnterior As String = CStr(Nz(New FicheroParametros().Filter(Nothing, Nothing, Nothing).Rows(0).Item("Modelo"), String.Empty))
+                            Dim ModeloAnterior As String = CStr(Nz(New FicheroParametros().Filter(CType(Nothing, IFilter), Nothing, Nothing).Rows(0).Item("Modelo"), String.Empty))
 
                             If ModeloAnterior.Length > 0 Then
                                 Select Case ModeloAnterior
@@ -468,8 +468,8 @@ Public Class MntoFicherosDeclaracion
                             ' The letters form receives customers and suppliers built from the
                             ' "Declarado" table. If that task returns Nothing, only the file type
                             ' and year are passed.
-                            Dim oInfos As General.DataGenerarCartas = _
-                                        ExpertisApp.ExecuteTask(Of DataTable, General.DataGenerarCartas)(AddressOf General.CompletarInformacionClientesProveedores, data.DataSource.Tables("Declarado"))
+                            Dim oInfos As Business.Ficheros.General.DataGenerarCartas = _
+                                        ExpertisApp.ExecuteTask(Of DataTable, Business.Ficheros.General.DataGenerarCartas)(AddressOf Business.Ficheros.General.CompletarInformacionClientesProveedores, data.DataSource.Tables("Declarado"))
 
                             Dim hstTask As New Hashtable
                             hstTask.Add("IDTipoFichero", StDatos.IDTipoFichero)
@@ -498,7 +498,7 @@ Public Class MntoFicherosDeclaracion
 
             Dim InformeAImprimir As String = String.Empty
 
-            Dim ModeloAnterior As String = CStr(Nz(New FicheroParametros().Filter(Nothing, Nothing, Nothing).Rows(0).Item("Modelo"), String.Empty))
+            Dim ModeloAnterior As String = CStr(Nz(New FicheroParametros().Filter(CType(Nothing, IFilter), Nothing, Nothing).Rows(0).Item("Modelo"), String.Empty))
 
             If ModeloAnterior.Length > 0 Then
                 Select Case ModeloAnterior

@@ -183,7 +183,7 @@ Partial Public Class MntoFicherosDeclaracionDatos
     ''' Carga los parámetros almacenados en tabla de parámetros
     ''' </summary>
     Private Sub LoadFichParametros()
-        DtFichParams = New FicheroParametros().Filter(Nothing, Nothing, Nothing)
+        DtFichParams = New FicheroParametros().Filter(CType(Nothing, IFilter), Nothing, Nothing)
     End Sub
 
     Private Sub LoadFormActions()

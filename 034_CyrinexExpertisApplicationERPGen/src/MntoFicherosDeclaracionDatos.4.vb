@@ -92,7 +92,7 @@ Partial Public Class MntoFicherosDeclaracionDatos
 
                                 Next
                                 'Deben estar agrupados por panel Panel
-                                Dim ctrlList As List(Of Control) = ctrl1.Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.Calendar OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.CodeDescriptionCombo OrElse TypeOf p Is Janus.Windows.UI.StatusBar.UIStatusBar OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.CheckBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.ComboBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.Label).ToList
+                                Dim ctrlList As List(Of Control) = ctrl1.Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.CalendarBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.AdvSearch OrElse TypeOf p Is Janus.Windows.UI.StatusBar.UIStatusBar OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.CheckBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.ComboBox OrElse TypeOf p Is Cyrinex.Expertis.Engine.UI.Label).ToList
                                 ' A panel with none of the listed input or label types is
                                 ' hidden even if its Tag matched.
                                 If ctrlList.Count <= 0 Then

@@ -36,9 +36,9 @@ Public Class MntoTipoIva
     End Sub
 
     Private Sub Grid_UpdatingRecord(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Grid.UpdatingRecord
-        Dim objAPC As Lornezo.Application.ERP.CommonClasses.AltaPlanContable
+        Dim objAPC As Cyrinex.Expertis.Application.ERP.CommonClasses.AltaPlanContable
         With Me.Grid
-            objAPC = New Lornezo.Application.ERP.CommonClasses.AltaPlanContable
+            objAPC = New Cyrinex.Expertis.Application.ERP.CommonClasses.AltaPlanContable
             If Length(.Value("CCSoportado")) > 0 Then
                 e.Cancel = Not objAPC.ValidaCuentaContable(.Value("CCSoportado"), Me.strEjerActual, "", False, "")
             End If
@@ -66,7 +66,7 @@ Public Class MntoTipoIva
     Private Sub LoadERPData()
         ' Read once at load. The account filter, the account validation and the business
         ' context all use this fiscal year.
-        Me.strEjerActual = ExpertisApp.ExecuteTask(Of Date, String)(AddressOf Lornezo.Business.Financiero.EjercicioContable.Predeterminado, Nothing)
+        Me.strEjerActual = ExpertisApp.ExecuteTask(Of Date, String)(AddressOf Cyrinex.Expertis.Business.Financiero.EjercicioContable.Predeterminado, Nothing)
 
         Dim dv As DataView
 
@@ -79,7 +79,7 @@ Public Class MntoTipoIva
         Dim tbBase As DataTable
 
         objBusinessObject = New DataEngine
-        tbBase = objBusinessObject.Filter("tbMaestroTipoIva", Nothing, Nothing, Nothing, False, False)
+        tbBase = objBusinessObject.Filter("tbMaestroTipoIva", CType(Nothing, IFilter), Nothing, Nothing, False, False)
 
         BindEditEvents(tbBase)
         Me.Grid.DataSource = tbBase
@@ -87,13 +87,13 @@ Public Class MntoTipoIva
 
     Private Sub MntoTipoIva_RecordUpdating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.RecordUpdating
         Dim tbBase As DataTable = Me.Grid.DataSource
-        Dim objFicheros As Lornezo.Business.Ficheros.FicherosModelo
+        Dim objFicheros As Cyrinex.Expertis.Business.Ficheros.FicherosModelo
 
-        objFicheros = New Lornezo.Business.Ficheros.FicherosModelo
+        objFicheros = New Cyrinex.Expertis.Business.Ficheros.FicherosModelo
         ' The whole bound table is sent under this name, then the grid is requeried to reload
         ' saved data.
         tbBase.TableName = "TipoIVA"
-        ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Lornezo.Business.Ficheros.FicherosModelo.ActualizarDatosEntidad, tbBase)
+        ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Cyrinex.Expertis.Business.Ficheros.FicherosModelo.ActualizarDatosEntidad, tbBase)
         Me.Requery.InvokeOnClick()
     End Sub
 

@@ -2,7 +2,7 @@ Option Compare Text
 
 Imports Cyrinex.Expertis.Business.BusinessEnum
 
-<Serializable()> Public Class DataFichDeclaDatos
+<Serializable()> Partial Public Class DataFichDeclaDatos
     Public IDDeclaracion As Integer
     Public IDModelo As String
 

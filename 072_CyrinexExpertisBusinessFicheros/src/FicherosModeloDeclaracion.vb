@@ -124,7 +124,7 @@ Public Class FicherosModeloDeclaracion
     ' the calculated and declared values both get the same formatted value. When it is on, only
     ' ValorDeclarado is rewritten on the existing rows, so the stored ValorCalculado is kept.
     If Not data.EstDatosF.DeclararResultadoTabla Then
-      AdminData.Execute("DELETE tbFicherosModeloResultado WHERE IDDeclaracion = " & data.IDDeclaracion, ExecuteCommand.NoAction, True)
+      AdminData.Execute("DELETE tbFicherosModeloResultado WHERE IDDeclaracion = " & data.IDDeclaracion, ExecuteCommand.NoAction, False)
 
       If Not data.EstDatos.Log Is Nothing AndAlso data.EstDatos.Log.List.Count > 0 Then 'existe el objeto Log
 

@@ -1,6 +1,6 @@
 Imports Cyrinex.Expertis.Engine.BE
 
-Public Class FicherosModeloDeclaracionDatos
+Partial Public Class FicherosModeloDeclaracionDatos
 
     Inherits BusinessHelper
 

@@ -27,7 +27,7 @@ Partial Public Class FicherosModeloDetalle
 		Public AñoDeclaracionIVA As Integer
 	End Class
 	<Serializable()>
-	Public Class EstFinalDataFile
+	Partial Public Class EstFinalDataFile
 		Public IDTipoFichero As String
 		Public Año As Integer
 		''' <summary>

@@ -19,7 +19,7 @@ Imports Cyrinex.Expertis.Business.BusinessEnum
 ''' Builds layout rows for a declaration file model from a sample XML generated from its schema,
 ''' and produces SQL that recreates a model in another database.
 ''' </summary>
-Public Class XSDToXML
+Partial Public Class XSDToXML
 
 #Region "Estructuras"
 

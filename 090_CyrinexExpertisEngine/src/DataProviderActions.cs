@@ -82,7 +82,10 @@ namespace Cyrinex.Expertis.Engine
         // The projects screen (044): the first, last, next or previous record, a given one, and the data read again.
         MoveFirst = GoFirst, MoveLast = GoLast, MoveNext = GoNext, MovePrevious = GoPrevious, MoveTo = GoRecord, RefreshData = Refresh,
         // The rental screen (003): the contract under the filter it gives (Normal).
-        Normal = All
+        Normal = All,
+        // The files' screens (034): a declaration read by its key (FillByPKey) and the model under
+        // the filter it gives, after its layout was copied (GoAny).
+        FillByPKey = GoRecord, GoAny = All
 			}
 			#endregion
 }

@@ -60,7 +60,9 @@ namespace Cyrinex.Expertis.Engine
         // ... and the sales statistics' (142) state and yes/no filters given as numbers (NoString).
         NoString = Numeric,
         // ... and the SILICIE processes (066) List, InList and In for a list of entry ids (Guid).
-        List = Guid, InList = Guid, In = Guid
+        List = Guid, InList = Guid, In = Guid,
+        // ... and the files' input VAT update query (034) MustTranslate for a date bound.
+        MustTranslate = DateTime
     }
     #endregion
 }

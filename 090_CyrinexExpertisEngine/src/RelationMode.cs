@@ -75,6 +75,8 @@ namespace Cyrinex.Expertis.Engine
         // through IDFactura and requeried by hand.
         OutOfDate = ChildMode,
         // ... and 025 EMCS's DAA link dialog OneRowOneRecord for a grid bound on its own.
-        OneRowOneRecord = NoRelation
+        OneRowOneRecord = NoRelation,
+        // ... and the files' parameters dialog (034 frmMtoFicheroParametros), whose grid is read on its own.
+        Inner = NoRelation
     }
 }

@@ -179,4 +179,9 @@ Public Enum RecordsState
     SavedRecord = Saved
     DataEdit = Modified
     NewDetail = Modified
+    ' The files' declaration screens (034): a declaration shown to be looked at (Visualizar) and
+    ' one whose edits are dropped when the screen closes (Canceled, CancelEdit): no pending change.
+    Visualizar = Saved
+    Canceled = Saved
+    CancelEdit = Saved
 End Enum

@@ -138,6 +138,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Alava = 6
         Bizkaia = 7
         Navarra = 8
+        ' The files' buildings grid (034 GridInmuebles): a new building, its situation not yet set.
+        Alta = SinDefinir
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -1302,6 +1304,13 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         XML = FicheroXML
         Delimitado = FicheroPlanoDelimitado
         Impresion = 3
+        ' The files' screens (034): a fixed-width file (NoXML, Posicional), a delimited one of data
+        ' alone, with no positions or lengths (XMLOnlyData), and an XML file (XMLCompleto, Electronico).
+        NoXML = FicheroPlanoFijo
+        Posicional = FicheroPlanoFijo
+        XMLOnlyData = FicheroPlanoDelimitado
+        XMLCompleto = FicheroXML
+        Electronico = FicheroXML
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

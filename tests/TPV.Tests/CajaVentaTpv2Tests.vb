@@ -20,7 +20,7 @@
     ''' C019, the shop TPV086, seller VEN086, 100 in the drawer); a message besides that dialog fails
     ''' the test.
     ''' </summary>
-    Private Shared Function AbrirCaja(ByVal [alias] As String) As Cyrinex.Expertis.Engine.UI.SimpleMnto
+    Friend Shared Function AbrirCaja(ByVal [alias] As String) As Cyrinex.Expertis.Engine.UI.SimpleMnto
         Dim form As System.Windows.Forms.Form = Nothing
         Dim textos As List(Of String) = Pantallas.Responder(Sub() form = ShellSession.OpenProgram([alias]),
             Function(f As System.Windows.Forms.Form, texto As String)

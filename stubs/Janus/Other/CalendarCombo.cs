@@ -93,6 +93,8 @@ namespace Janus.Windows.CalendarCombo
         public bool ShowTodayButton { get; set; } = true;
         public bool ShowUpDown { get { return dtp.ShowUpDown; } set { dtp.ShowUpDown = value; } }
         public bool ShowDropDown { get; set; } = true;
+        public int DayIncrement { get; set; } = 1;
+        public int MonthIncrement { get; set; } = 1;
         public bool ReadOnly { get { return readOnly; } set { readOnly = value; } }
         public DateTime MinDate { get { return dtp.MinDate; } set { dtp.MinDate = value; } }
         public DateTime MaxDate { get { return dtp.MaxDate; } set { dtp.MaxDate = value; } }

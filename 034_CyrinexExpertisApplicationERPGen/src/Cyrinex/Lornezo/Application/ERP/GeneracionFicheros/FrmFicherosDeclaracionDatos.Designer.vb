@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Application.ERP.GeneracionFicheros
-Namespace Global.Cyrinex.Lornezo.Application.ERP.GeneracionFicheros
+Namespace Global.Cyrinex.Expertis.Application.ERP.GeneracionFicheros
 Partial Public Class FrmFicherosDeclaracionDatos
-    Inherits Cyrinex.Lornezo.Engine.UI.FormBase
+    Inherits Cyrinex.Expertis.Engine.UI.FormBase
 
     'NOTA: el Diseñador de Windows Forms necesita el siguiente método
     'Se puede modificar usando el Diseñador de Windows Forms.  

@@ -1,0 +1,114 @@
+' 034 GeneracionFicheros, the screens of the official and bank files, opened from their menu rows:
+' the models and their layout, the declarations of a model (a file generated, kept in the history
+' and read back), the models' information programs, the buildings, the 347 letters and the queries
+' of what a file declares.
+<TestFixture()> Public Class GeneracionFicherosTests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        Pantallas.Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarPantallas()
+        Pantallas.Cerrar()
+    End Sub
+
+    ' The models' screen shows the seeded flat model with its layout (three fields, one page) and
+    ' saves a change of its description through FicherosModelo.
+    <Test()> Public Sub ElModeloMuestraSuPlantillaYGuardaUnCambio()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MNTOFICH"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {"TXT01"})
+        Application.DoEvents()
+        Assert.AreEqual("TXT01", form.CurrentRow("IDModelo"))
+        Dim plantilla As Grid = Pantallas.Control(Of Grid)(form, "GrdDatosPlantilla")
+        CollectionAssert.AreEqual({"NIF", "RazonSocial", "Importe"}, Pantallas.Columna(plantilla, "NombreCampo"))
+        form.CurrentRow("DescModelo") = "Fichero plano de prueba (cambiado)"
+        Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
+        Assert.AreEqual("Fichero plano de prueba (cambiado)", New Cyrinex.Expertis.Business.Ficheros.FicherosModelo().SelOnPrimaryKey("TXT01").Rows(0)("DescModelo"))
+    End Sub
+
+    ' "Generar Fichero" of the declarations screen: the year and folder chosen in FrmLanzarFichero,
+    ' the model's layout is evaluated and written as one fixed-width line in TXT01-20240101-20241231-2024 (the model, its dates and year); the
+    ' declaration is kept in the model's history with the file's name and folder.
+    <Test()> Public Sub LaDeclaracionGeneraElFicheroYLoGuardaEnElHistorial()
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "fich_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        Try
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MNTOFICHDECLA"), SimpleMnto)
+            form.NavigateToPrimaryKey(New Object() {"TXT01"})
+            Application.DoEvents()
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Generar Fichero",
+                Function(f As Form, texto As String)
+                    Dim lanzar = TryCast(f, Cyrinex.Expertis.Application.ERP.GeneracionFicheros.FrmLanzarFichero)
+                    If lanzar IsNot Nothing Then
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cmbAnioDeclaracion").Value = 2024
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(f, "cbxFechaDesde").Value = #1/1/2024#
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(f, "cbxFechaHasta").Value = #12/31/2024#
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.TextBox)(f, "TxtRutaFichero").Text = carpeta
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(f, "BtnAceptar").PerformClick()
+                    End If
+                    Return DialogResult.OK
+                End Function)
+            Dim fichero As String = Path.Combine(carpeta, "TXT01-20240101-20241231-2024")
+            Assert.IsTrue(File.Exists(fichero), String.Join(" | ", textos))
+            Dim lineas() As String = File.ReadAllLines(fichero)
+            Assert.AreEqual(1, lineas.Length)
+            Assert.AreEqual("B12345678", lineas(0).Substring(0, 9))
+            Assert.AreEqual("EMPRESA DEMOSTRACION", lineas(0).Substring(9, 20))
+            Dim decla As DataTable = New Cyrinex.Expertis.Business.Ficheros.FicherosModeloDeclaracion().Filter(New StringFilterItem("RutaFichero", carpeta))
+            Assert.AreEqual(1, decla.Rows.Count)
+            Assert.AreEqual("TXT01", decla.Rows(0)("IDTipoFichero"))
+            Assert.AreEqual("TXT01-20240101-20241231-2024", decla.Rows(0)("NombreFichero"))
+        Finally
+            Directory.Delete(carpeta, True)
+        End Try
+    End Sub
+
+    ' A model keeps its declarations' data (the data screen opens on them) only where one of its
+    ' information programs is that screen.
+    <Test()> Public Sub SoloElModeloConLaPantallaDeDatosGuardaSusDatos()
+        Dim info As New Cyrinex.Expertis.Business.Ficheros.FicherosModeloInfo
+        Dim dt As DataTable = info.AddNewForm()
+        dt.Rows(0)("IDModelo") = "TXT01"
+        dt.Rows(0)("Formulario") = "MNTOFICHDECLADAT"
+        dt.Rows(0)("Descripcion") = "Datos"
+        info.Update(dt)
+        Try
+            Assert.IsTrue(New Cyrinex.Expertis.Business.Ficheros.DataFichDeclaDatos().CheckModelo("TXT01"))
+            Assert.IsFalse(New Cyrinex.Expertis.Business.Ficheros.DataFichDeclaDatos().CheckModelo("RM"))
+        Finally
+            info.Delete(info.Filter(New StringFilterItem("IDModelo", "TXT01")))
+        End Try
+    End Sub
+
+    ' The scripts of a model (MntoFicheros' "Generar Scripts Plantilla"): its tables once, then the
+    ' definition of each view its layout names, as the database keeps it.
+    <Test()> Public Sub LosScriptsLlevanElModeloYLaDefinicionDeSusVistas()
+        Dim datos As New List(Of Cyrinex.Expertis.Business.Ficheros.XSDToXML.DataProcsViews)
+        datos.Add(New Cyrinex.Expertis.Business.Ficheros.XSDToXML.DataProcsViews("TXT01", True, "tbFicherosModelo", True, Cyrinex.Expertis.Business.Ficheros.XSDToXML.enumTipoDatoScripts.tbModelo))
+        datos.Add(New Cyrinex.Expertis.Business.Ficheros.XSDToXML.DataProcsViews("TXT01", True, "tbFicherosModeloDetalle", True, Cyrinex.Expertis.Business.Ficheros.XSDToXML.enumTipoDatoScripts.tbModelo))
+        datos.Add(New Cyrinex.Expertis.Business.Ficheros.XSDToXML.DataProcsViews("TXT01", True, "vFichClientes", False, Cyrinex.Expertis.Business.Ficheros.XSDToXML.enumTipoDatoScripts.tbVista))
+        Dim script As String = ExpertisApp.ExecuteTask(Of List(Of Cyrinex.Expertis.Business.Ficheros.XSDToXML.DataProcsViews), String)(AddressOf Cyrinex.Expertis.Business.Ficheros.XSDToXML.GenerateScripts, datos)
+        Assert.AreEqual(1, System.Text.RegularExpressions.Regex.Matches(script, "SCRIPT MODELO: TXT01").Count)
+        StringAssert.Contains("nifrepresentantelegal", script.ToLowerInvariant())
+    End Sub
+
+    ' The buildings' grid shows the seeded building the 347 declares.
+    <Test()> Public Sub LosInmueblesMuestranElSembrado()
+        Dim form As Form = Pantallas.Abrir("INMCAB")
+        CollectionAssert.Contains(Pantallas.Columna(Pantallas.Control(Of Grid)(form, "Grid"), "IDInmueble"), "LOCAL1")
+    End Sub
+
+    ' Each other program opens from its menu row with no message.
+    <Test()> Public Sub LasDemasPantallasAbren()
+        For Each [alias] As String In {"GRDFICHMOD", "MNTOGENCARTAS347", "CIFICHCLI", "CIFICHPROV", "CIFICHFACV", "CIFICHFACC", "CIFICHIVAINV", "CIFICHLISTAFACT", "TIPOIVAFICH"}
+            Assert.IsNotNull(Pantallas.Abrir([alias]), [alias])
+            Pantallas.Cerrar()
+        Next
+    End Sub
+
+End Class

@@ -1,0 +1,66 @@
+Imports Cyrinex.Expertis.Engine.UI
+Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
+
+' 019 ControlCaja, issue 25's last jobs: an article read at the till (TPV) becomes a line with its
+' price, VAT and amount (077 AlbaranVentaLinea's rules); the till's orders (TPVPV) start an order of
+' the till; closing the till lists its payment methods by name and closes the till's session.
+<TestFixture()> Public Class CajaVentaTpv3Tests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarPantallas()
+        Pantallas.Cerrar()
+    End Sub
+
+    ''' <summary>Two shirts typed at the till ("2*" and the code): the line takes the price list's 10 without VAT, its 21% type and 20.</summary>
+    <Test()> Public Sub CajaPoneElPrecioElIVAYElImporteDelArticuloLeido()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")
+        Pantallas.Control(Of System.Windows.Forms.Control)(form, "TxtCodigo").Text = "2*CAJ019-CAM"
+        Pantallas.SinMensajes(Sub() Pantallas.Control(Of System.Windows.Forms.Button)(form, "BtnAceptar").PerformClick())
+        Dim linea As DataRow = DirectCast(Pantallas.Campo(Of Grid)(form, "GrdTPV").DataSource, DataTable).Select("IDArticulo = 'CAJ019-CAM'")(0)
+        Assert.AreEqual("Camiseta", linea("DescArticulo"))
+        Assert.AreEqual(2, CDbl(linea("QServida")))
+        Assert.AreEqual(10, CDbl(linea("Precio")), 0.0001)
+        Assert.AreEqual("G019", linea("IDTipoIva"))
+        Assert.AreEqual(20, CDbl(linea("Importe")), 0.0001)
+    End Sub
+
+    ''' <summary>The till's orders open on a new order of the till C019, its seller and the shop's counter customer, numbered.</summary>
+    <Test()> Public Sub PedidosEnCajaEmpiezaUnPedidoDeLaCaja()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPVPV")
+        Assert.AreEqual("C019", form.CurrentRow("IDTPV"))
+        Assert.AreEqual("VEN086", form.CurrentRow("IDVendedorTPV"))
+        Assert.AreEqual("TPV086CLI", form.CurrentRow("IDCliente"))
+        Assert.IsTrue(Length(form.CurrentRow("NPedido")) > 0)
+    End Sub
+
+    ''' <summary>Closing the till asks for its final count, listing the shop's card payment by name, and closes the till's session with it.</summary>
+    <Test()> Public Sub CerrarLaCajaMuestraSusFormasDePagoYCierraLaSesion()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")
+        Dim IDCierre As Integer = Pantallas.Campo(Of Caja.DataTPV)(form, "MyDataTPV").IDCierre
+        Dim formas As List(Of String) = Nothing
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() form.Close(),
+            Function(f As System.Windows.Forms.Form, texto As String)
+                If TypeOf f Is Caja.frmSaldoFinalCajaTPV Then
+                    Dim pagos As DataTable = DirectCast(Pantallas.Campo(Of Grid)(f, "GrdFormasPago").DataSource, DataTable)
+                    formas = (From r As DataRow In pagos.Rows Select CStr(r("DescFormaPago"))).ToList()
+                    Pantallas.Campo(Of NumericTextBox)(f, "NtbSaldoFinal").Value = 130
+                    Pantallas.Campo(Of System.Windows.Forms.Button)(f, "BtnAceptar").PerformClick()
+                    Return f.DialogResult
+                End If
+                Return System.Windows.Forms.DialogResult.OK
+            End Function)
+        Assert.IsNotNull(formas, String.Join(" | ", textos))
+        CollectionAssert.Contains(formas, "Tarjeta")
+        Dim sesion As DataRow = New Cyrinex.Expertis.Business.TPV.TPVCaja().SelOnPrimaryKey(IDCierre).Rows(0)
+        Assert.AreEqual(130, CDbl(sesion("SaldoFinal")), 0.0001, String.Join(" | ", textos))
+        Assert.IsFalse(IsDBNull(sesion("HoraHasta")))
+    End Sub
+
+End Class
