@@ -95,6 +95,9 @@ Public Enum EstadoStock
     Definitivo = NoActualizado
     UbicacionNegativa = 4
     Correcto = Actualizado
+    ''' <summary>The winery's tank adjustment's names (005): a movement made.</summary>
+    Confirmado = Actualizado
+    PosibleConfirmado = Actualizado
     ''' <summary>The maintenance material lines' names (041): stock moved out (sold) and returned, as enumavlEstadoStock.</summary>
     Vendido = Cyrinex.Expertis.Business.BusinessEnum.enumavlEstadoStock.Vendido
     Devuelto = Cyrinex.Expertis.Business.BusinessEnum.enumavlEstadoStock.Devuelto

@@ -2,7 +2,7 @@ Imports Cyrinex.Expertis.Application.ERP.Bodega
 Namespace Global.Cyrinex.Lornezo.Application.ERP.Bodega
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class BdgZonasFinca
-  Inherits Cyrinex.Lornezo.Engine.UI.GridMnto
+  Inherits Cyrinex.Expertis.Engine.UI.GridMnto
 
   'Control reemplaza a Dispose para limpiar la lista de componentes.
   <System.Diagnostics.DebuggerNonUserCode()> _
@@ -44,7 +44,7 @@ Partial Class BdgZonasFinca
     '
     'Grid
     '
-    Me.Grid.AdvSearchColumns = New Cyrinex.Lornezo.Engine.UI.AdvSearchColumns(New Cyrinex.Lornezo.Engine.UI.AdvSearchColumn() {New Cyrinex.Lornezo.Engine.UI.AdvSearchColumn("IDExplotacionFinca", "BdgExplotacionFinca", "IDExplotacionFinca", New Cyrinex.Lornezo.Engine.UI.ASSelectedColumns(New Cyrinex.Lornezo.Engine.UI.ASSelectedColumn() {New Cyrinex.Lornezo.Engine.UI.ASSelectedColumn("DescExplotacionFinca", "DescExplotacionFinca")})), New Cyrinex.Lornezo.Engine.UI.AdvSearchColumn("IDAlmacen", "Almacen", "IDAlmacen", New Cyrinex.Lornezo.Engine.UI.ASSelectedColumns(New Cyrinex.Lornezo.Engine.UI.ASSelectedColumn() {New Cyrinex.Lornezo.Engine.UI.ASSelectedColumn("DescAlmacen", "DescAlmacen")}))})
+    Me.Grid.AdvSearchColumns = New Cyrinex.Expertis.Engine.UI.AdvSearchColumns(New Cyrinex.Expertis.Engine.UI.AdvSearchColumn() {New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDExplotacionFinca", "BdgExplotacionFinca", "IDExplotacionFinca", New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(New Cyrinex.Expertis.Engine.UI.ASSelectedColumn() {New Cyrinex.Expertis.Engine.UI.ASSelectedColumn("DescExplotacionFinca", "DescExplotacionFinca")})), New Cyrinex.Expertis.Engine.UI.AdvSearchColumn("IDAlmacen", "Almacen", "IDAlmacen", New Cyrinex.Expertis.Engine.UI.ASSelectedColumns(New Cyrinex.Expertis.Engine.UI.ASSelectedColumn() {New Cyrinex.Expertis.Engine.UI.ASSelectedColumn("DescAlmacen", "DescAlmacen")}))})
     Grid_DesignTimeLayout.LayoutString = resources.GetString("Grid_DesignTimeLayout.LayoutString")
     Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
     Me.Grid.EntityName = "BdgZonaFinca"

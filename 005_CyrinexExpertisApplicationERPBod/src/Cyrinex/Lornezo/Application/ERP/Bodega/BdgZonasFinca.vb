@@ -6,7 +6,7 @@ Imports Cyrinex.Lornezo.Engine.UI
 
 Namespace Global.Cyrinex.Lornezo.Application.ERP.Bodega
 Public Class BdgZonasFinca
-  Inherits Cyrinex.Lornezo.Engine.UI.GridMnto
+  Inherits Cyrinex.Expertis.Engine.UI.GridMnto
 
 #Region " Código generado por el Diseñador de Windows Forms "
 
