@@ -687,11 +687,10 @@ Public Class MntoPartesTrabajo
                         e.Cancel = True
                         .Columns(e.Column.Key).ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Ellipsis
                     End If
-                ' Every other cell cancels in-cell editing while the line is neither closed nor
-                ' invoiced.
+                ' Every other cell cancels in-cell editing while the line is closed or invoiced.
                 Case Else
-                    e.Cancel = Not Nz(.Value("Cierre"), False) _
-                        AndAlso Not Nz(.Value("Facturado"), False)
+                    e.Cancel = Nz(.Value("Cierre"), False) _
+                        OrElse Nz(.Value("Facturado"), False)
             End Select
         End With
     End Sub

@@ -113,7 +113,7 @@ Public Class MntCtlProdOFCompleta
 #Region " Carga de datos "
     Private Sub LoadData()
         Dim dtStockTipoMov As DataTable
-        Dim tm As New TipoMovimiento
+        Dim tm As New Business.Negocio.TipoMovimiento
 
         Dim p As New Parametro()
         mGestionBodega = p.GestionBodegas()

@@ -60,14 +60,14 @@ Partial Public Class MntoOrdenFabricacion
         Me.FormActions.Add("Generar control de proceso", New ActionProcedure(AddressOf AccionGenerarControlProceso), ExpertisApp.GetIcon("gear_preferences.ico"))
         ' The warehouse actions exist only under warehouse management, so ExecuteActions has no
         ' entry for cnGENERAR_OP_BODEGA otherwise.
-#If BODEGA Then
-        ' The winery's actions join with the winery parts (064/005), which this program does not hold.
         If Me.mGestionBodega Then
             Me.AddSeparator()
+#If BODEGA Then
+            ' The winery's operation generation joins with the winery parts (064/005), which this program does not hold.
             Me.FormActions.Add(cnGENERAR_OP_BODEGA, New ActionProcedure(AddressOf AccionGenerarOpBodega), ExpertisApp.GetIcon("data_replace.ico"))
+#End If
             Me.FormActions.Add("Ajuste negativo de O.F.", New ActionProcedure(AddressOf AccionAjusteNegativoOF), ExpertisApp.GetIcon("data_edit.ico"))
         End If
-#End If
     End Sub
 
     Protected Overridable Sub LoadGridActions()
@@ -141,6 +141,7 @@ Partial Public Class MntoOrdenFabricacion
             ExpertisApp.GenerateMessage("El Artículo a fabricar no es un Artículo de Bodega.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
+#End If
 
     Public Overridable Sub AccionAjusteNegativoOF()
         Dim frmAjuste As New frmAjusteNegativoOF
@@ -162,7 +163,6 @@ Partial Public Class MntoOrdenFabricacion
             Me.Requery.InvokeOnClick()
         End If
     End Sub
-#End If
 
     Protected Overridable Sub AccionAbrirMantenimientoArticulo()
         ExpertisApp.OpenForm("MARTICULO", New FilterItem("IDArticulo", FilterOperator.Equal, Me.grxMateriales.GetValue("IDComponente")))

@@ -70,8 +70,8 @@ Public Class MntoOTControlLinea
         Dim bCorregir As Boolean = False
 
         ' The stock movement is undone only for lines in the with-movement state that also keep a
-        ' movement id.
-        If data("EstadoStock") = Cyrinex.Expertis.Business.Negocio.EstadoStock.ConMovimiento AndAlso _
+        ' movement id (a line with no stock state, as labour and expenses, has none).
+        If Nz(data("EstadoStock"), 0) = Cyrinex.Expertis.Business.Negocio.EstadoStock.ConMovimiento AndAlso _
             Length(data("IDMovimiento")) > 0 Then bCorregir = True
         If bCorregir Then
             Dim dr As New ProcesoOT.DatosCorregirMovimiento

@@ -94,10 +94,10 @@ Partial Public Class Articulo
         For Each dr As DataRow In data.Articulos.Rows
             Dim dtArt As DataTable = art.SelOnPrimaryKey(dr("IDArticulo"))
             If dtArt.Rows.Count = 0 Then Continue For
-            Dim dtComp As DataTable = New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", dr("IDArticulo")))
-            If dtComp.Rows.Count > 0 Then
+            Dim dtComp() As DataRow = New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", dr("IDArticulo"))).Select("IDComponente <> ''")
+            If dtComp.Length > 0 Then
                 Dim coste As Double = 0
-                For Each comp As DataRow In dtComp.Rows
+                For Each comp As DataRow In dtComp
                     Dim dtC As DataTable = art.SelOnPrimaryKey(comp("IDComponente"))
                     If dtC.Rows.Count > 0 Then coste += Nz(dtC.Rows(0)("PrecioEstandarA"), 0) * Nz(comp("Cantidad"), 0)
                 Next

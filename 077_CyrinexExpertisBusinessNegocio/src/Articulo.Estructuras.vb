@@ -38,6 +38,7 @@ Partial Public Class Articulo
         End If
         For Each linea As DataRow In seleccion
             Dim componente As String = linea("IDComponente") & String.Empty
+            If componente.Length = 0 Then Continue For
             Dim cantidad As Double = Nz(linea("Cantidad"), 1)
             Dim dr As DataRow = dt.NewRow
             dr("IDArticulo") = IDArticulo

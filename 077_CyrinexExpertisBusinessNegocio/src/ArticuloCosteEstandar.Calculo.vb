@@ -123,7 +123,7 @@ Partial Public Class ArticuloCosteEstandar
             dt.Rows.Add(fila)
             Dim unitario As Double
             Dim tipo As enumacsTipoArticulo = enumacsTipoArticulo.acsCompra
-            If Not rama.Contains(idComp) AndAlso New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", idComp)).Rows.Count > 0 Then
+            If Not rama.Contains(idComp) AndAlso New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", idComp)).Select("IDComponente <> ''").Length > 0 Then
                 tipo = enumacsTipoArticulo.acsFabrica
                 rama.Add(idComp)
                 unitario = CosteComponentes(IDArticuloPadre, idComp, nivel + 1, acumulada * cantidad, fecha, dt, rama)

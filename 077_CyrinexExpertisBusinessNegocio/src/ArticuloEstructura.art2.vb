@@ -29,7 +29,7 @@ Partial Public Class ArticuloEstructura
     ''' <summary>
     ''' Copies the source item's structure to the destination item, under IDEstructuraDestino (empty:
     ''' the source structure's ID): the source's rows of that structure (tbArticuloEstructura, main
-    ''' when the item has no main structure yet) that the item does not hold, then the structure's
+    ''' when the item has no main structure yet) that the destination structure does not hold, then the structure's
     ''' component lines it does not hold (Estructura.CopiarComponenteInfo).
     ''' </summary>
     <Task()> Public Shared Sub CopiarEstructura(ByVal data As CopiarComponentesInfo, ByVal services As ServiceProvider)
@@ -44,7 +44,7 @@ Partial Public Class ArticuloEstructura
         Dim dtNew As DataTable = oAE.AddNew()
         For Each o As DataRow In dtOrig.Rows
             If o("IDComponente") & String.Empty = data.IDArticuloDestino Then Continue For
-            If dtDestino.Select("IDComponente = '" & (o("IDComponente") & String.Empty).Replace("'", "''") & "'").Length > 0 Then Continue For
+            If dtDestino.Select("IDEstructura = '" & data.IDEstructuraDestino.Replace("'", "''") & "' AND IDComponente = '" & (o("IDComponente") & String.Empty).Replace("'", "''") & "'").Length > 0 Then Continue For
             Dim dr As DataRow = dtNew.NewRow
             For Each col As DataColumn In dtOrig.Columns
                 If dtNew.Columns.Contains(col.ColumnName) Then dr(col.ColumnName) = o(col)

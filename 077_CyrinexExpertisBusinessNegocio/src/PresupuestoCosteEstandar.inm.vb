@@ -67,7 +67,7 @@ Partial Public Class PresupuestoCosteEstandar
             Dim art As DataTable = New Articulo().SelOnPrimaryKey(IDSource)
             If art.Rows.Count > 0 Then c("DescArticulo") = art.Rows(0)("DescArticulo")
             Dim articulos As New Articulo
-            For Each e As DataRow In New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", IDSource)).Rows
+            For Each e As DataRow In New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", IDSource)).Select("IDComponente <> ''")
                 Dim m As DataRow = dtMat.NewRow
                 m("IDLineaMaterial") = AdminData.GetAutoNumeric()
                 m("IDPresupuesto") = id

@@ -337,7 +337,7 @@ Public Class ProcesoAlbaranVenta
         For Each padre As DataRow In padres
             padre("TipoLineaAlbaran") = IIf(kit, enumavlTipoLineaAlbaran.avlKit, enumavlTipoLineaAlbaran.avlFantasma)
             Dim dtEst As DataTable = New ArticuloEstructura().Filter(New StringFilterItem("IDArticulo", padre("IDArticulo")))
-            For Each comp As DataRow In dtEst.Rows
+            For Each comp As DataRow In dtEst.Select("IDComponente <> ''")
                 Dim art As ArticuloInfo = articulos.GetEntity(comp("IDComponente"))
                 Dim dr As DataRow = doc.dtLineas.NewRow
                 dr("IDLineaAlbaran") = AdminData.GetAutoNumeric()

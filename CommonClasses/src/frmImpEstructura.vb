@@ -241,7 +241,7 @@ Public Class frmImpEstructura
         mdtComponentes.Columns.Add("Cantidad", GetType(Double))
         mdtComponentes.Columns.Add("QUnidad", GetType(Double))
         Dim bhArticulo As New Articulo
-        For Each drEstructura As DataRow In dtEstructura.Rows
+        For Each drEstructura As DataRow In dtEstructura.Select("IDComponente <> ''")
             Dim dr As DataRow = mdtComponentes.NewRow
             dr("Importar") = True
             dr("IDComponente") = drEstructura("IDComponente")

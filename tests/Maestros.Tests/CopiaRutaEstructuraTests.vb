@@ -49,6 +49,39 @@
         End Try
     End Sub
 
+    <Test()> Public Sub CopiarSobreUnaEstructuraExistenteLaGuardaComoNuevaEstructura()
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDArticulo", "C4-MESA"))
+        f.Add(New StringFilterItem("IDEstructura", "E2"))
+        Try
+            form.NavigateToPrimaryKey(New Object() {"C4-MESA"})
+            Pestaña("CopiaEstructuras")
+            Pantallas.Control(Of AdvSearch)(form, "AdvArticuloOrigenEstructura").Value = "C4-MESA"
+            Dim origen As TreeNode = Pantallas.Control(Of TreeView)(form, "tvwCopiarEstructura").Nodes(0)
+            Dim destino As TreeView = Pantallas.Control(Of TreeView)(form, "tvwEstructuras")
+            Dim punto As Drawing.Point = destino.PointToScreen(New Drawing.Point(5, destino.ClientSize.Height - 3))
+            Mensajes.Respuesta = DialogResult.Yes
+            Mensajes.Dialogos("frmAddEstructura") = Sub(d As Form)
+                                                        Dialogos.Escribir(d, "txtIDEstructura", "E2")
+                                                        Dialogos.Escribir(d, "txtDescEstructura", "Estructura copiada")
+                                                        d.BeginInvoke(New MethodInvoker(AddressOf Pantallas.Control(Of System.Windows.Forms.Button)(d, "CmbAceptar").PerformClick))
+                                                    End Sub
+            Dim args As New DragEventArgs(New DataObject(origen.Tag), 0, punto.X, punto.Y, DragDropEffects.All, DragDropEffects.Copy)
+            GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(destino, New Object() {args})
+            Application.DoEvents()
+
+            StringAssert.Contains("ya existe", Mensajes.Textos(0))
+            Assert.AreEqual("Estructura copiada", New ArticuloEstructura().Filter(f).Select("IDComponente = ''")(0)("DescEstructura"))
+            Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO"}, New Estructura().Filter(f, "IDComponente").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDComponente"))).ToArray())
+        Finally
+            Mensajes.Dialogos.Clear()
+            For Each bo As BusinessHelper In New BusinessHelper() {New Estructura(), New ArticuloEstructura()}
+                Dim dt As DataTable = bo.Filter(f)
+                If dt.Rows.Count > 0 Then bo.Delete(dt)
+            Next
+        End Try
+    End Sub
+
     <Test()> Public Sub LaImplosionMuestraDondeSeUsaElComponente()
         form.NavigateToPrimaryKey(New Object() {"C4-MESA"})
         Pestaña("Implosion")

@@ -73,6 +73,56 @@
         End Try
     End Sub
 
+    ' With the winery on, the order's "Ajuste negativo de O.F." (frmAjusteNegativoOF, 064's
+    ' BdgOperacion.AjusteNegativoOF) takes back 2 of its 5 tables: they leave A4ALM (SAJ), their 2 boards
+    ' come back into it (EAJ) and are consumed no more.
+    <Test()> Public Sub ElAjusteNegativoDeLaOrdenSacaLasMesasYDevuelveLosTableros()
+        Dim parametro As New Parametro
+        Dim bodegas As String = parametro.Texto("BODEGAS")
+        Dim stock As Func(Of String, DataTable) = Function(a) New ArticuloAlmacen().SelOnPrimaryKey(a, "A4ALM")
+        Dim mesas As DataTable = stock("P045-MESA"), tableros As DataTable = stock("P045-TABLERO")
+        Dim linea As DataTable = New OrdenEstructura().SelOnPrimaryKey(990451)
+        parametro.ActualizarValor("BODEGAS", "S")
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
+            Dim hecho As Boolean = False
+            Dim mensajes As New List(Of String)
+            Pantallas.Accion(form, "Ajuste negativo de O.F.",
+                Function(f As System.Windows.Forms.Form, texto As String)
+                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.OrdenFabricacion.frmAjusteNegativoOF AndAlso Not hecho Then
+                        hecho = True
+                        Dim cantidad As Cyrinex.Expertis.Engine.UI.NumericTextBox = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(f, "ntxCantidad")
+                        cantidad.Value = -2
+                        Pantallas.Salir(cantidad)
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cboTipoMovimientoSalida").Value = 8
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cboTipoMovimientoEntrada").Value = 7
+                        ' This tick's timer waits for it: the messages of the click are answered by another.
+                        mensajes = Pantallas.Responder(Sub() Pantallas.Campo(Of System.Windows.Forms.Button)(f, "cmbAceptar").PerformClick())
+                    End If
+                    Return System.Windows.Forms.DialogResult.OK
+                End Function)
+            CollectionAssert.Contains(mensajes, "Proceso finalizado.")
+            Assert.AreEqual(3, CDbl(New OrdenFabricacion().SelOnPrimaryKey(IDOrden).Rows(0)("QFabricada")))
+            Assert.AreEqual(CDbl(mesas.Rows(0)("StockFisico")) - 2, CDbl(stock("P045-MESA").Rows(0)("StockFisico")), 0.0001)
+            Assert.AreEqual(CDbl(tableros.Rows(0)("StockFisico")) + 2, CDbl(stock("P045-TABLERO").Rows(0)("StockFisico")), 0.0001)
+            Assert.AreEqual(CDbl(linea.Rows(0)("QConsumida")) - 2, CDbl(New OrdenEstructura().SelOnPrimaryKey(990451).Rows(0)("QConsumida")), 0.0001)
+        Finally
+            Pantallas.Cerrar()
+            parametro.ActualizarValor("BODEGAS", bodegas)
+            Dim orden As DataTable = New OrdenFabricacion().SelOnPrimaryKey(IDOrden)
+            orden.Rows(0)("QFabricada") = 5
+            Dim ahora As DataTable() = {stock("P045-MESA"), stock("P045-TABLERO"), New OrdenEstructura().SelOnPrimaryKey(990451)}
+            ahora(0).Rows(0)("StockFisico") = mesas.Rows(0)("StockFisico")
+            ahora(1).Rows(0)("StockFisico") = tableros.Rows(0)("StockFisico")
+            ahora(2).Rows(0)("QConsumida") = linea.Rows(0)("QConsumida")
+            Using TestSession.EnterCall()
+                For Each t As DataTable In {orden, ahora(0), ahora(1), ahora(2)}
+                    BusinessHelper.UpdateTable(t)
+                Next
+            End Using
+        End Try
+    End Sub
+
     Private Shared Function Abierta(ByVal [alias] As String, ByVal id As Integer) As Cyrinex.Expertis.Engine.UI.SimpleMnto
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir([alias]), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {id}))

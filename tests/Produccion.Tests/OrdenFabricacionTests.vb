@@ -162,4 +162,20 @@
         StringAssert.Contains("cuyo Estado sea 'Planificado'", Mensaje(ex))
     End Sub
 
+    <Test()> Public Sub UnAjusteNegativoQueNoPuedeMoverUnComponenteNoMueveNada()
+        ' OF045-0001 (990450, 5 tables made in A4ALM): its tables would leave, but the unknown component
+        ' can't come back, so the adjustment is undone whole (BdgOperacion.AjusteNegativoOF).
+        Dim mesas As Double = CDbl(New ArticuloAlmacen().SelOnPrimaryKey("P045-MESA", "A4ALM").Rows(0)("StockFisico"))
+        Dim componentes As New DataTable
+        For Each c As String In {"IDOrdenEstructura", "IDComponente", "IDAlmacen", "QDescontar", "Lote", "Ubicacion"}
+            componentes.Columns.Add(c)
+        Next
+        componentes.Rows.Add(0, "P045-NOEXISTE", "A4ALM", -1, DBNull.Value, DBNull.Value)
+        Dim datos As New Cyrinex.Expertis.Business.Bodega.BdgOperacion.dataAjusteNegativoOF(990450, "OF045-0001", 5, "P045-MESA", "A4ALM", "", "", Today, -1, 8, componentes, 7)
+        Dim r As StockUpdateData() = New DataEngine().ExecuteTask(GetType(Cyrinex.Expertis.Business.Bodega.BdgOperacion), "AjusteNegativoOF", datos)
+        Assert.AreEqual(EstadoStock.Erroneo, r.Last().Estado)
+        Assert.AreEqual(mesas, CDbl(New ArticuloAlmacen().SelOnPrimaryKey("P045-MESA", "A4ALM").Rows(0)("StockFisico")))
+        Assert.AreEqual(5, CDbl(New OrdenFabricacion().SelOnPrimaryKey(990450).Rows(0)("QFabricada")))
+    End Sub
+
 End Class

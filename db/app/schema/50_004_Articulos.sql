@@ -282,7 +282,7 @@ CREATE VIEW "frmMntoActualizarCosteEstandar" AS
               FROM "tbArticuloEstructura" e JOIN "tbMaestroArticulo" c ON c."IDArticulo" = e."IDComponente"
              WHERE e."IDArticulo" = a."IDArticulo") AS "CosteEstructura"
       FROM "tbMaestroArticulo" a
-     WHERE EXISTS (SELECT 1 FROM "tbArticuloEstructura" e WHERE e."IDArticulo" = a."IDArticulo");
+     WHERE EXISTS (SELECT 1 FROM "tbArticuloEstructura" e WHERE e."IDArticulo" = a."IDArticulo" AND e."IDComponente" <> '');
 
 -- Items with their state and stock (CIEstadoArticulos; the wine cellar columns stay empty here).
 CREATE VIEW "vFrmCIEstadoArticulos" AS

@@ -539,7 +539,7 @@ CREATE OR REPLACE VIEW "vNegOrdenFabricacionArticulo" AS
 SELECT a."IDArticulo", a."DescArticulo", a."IDUDInterna", a."ParamMaterial", a."ParamTerminado", a."NivelPlano",
        coalesce(a."TipoEstructura", false) AS "TipoEstructura", a."IDTipoEstructura",
        coalesce((SELECT min(ae."IDEstructura") FROM "tbArticuloEstructura" ae
-                  WHERE ae."IDArticulo" = a."IDArticulo" AND ae."Principal" = true AND ae."IDEstructura" IS NOT NULL),
+                  WHERE ae."IDArticulo" = a."IDArticulo" AND ae."Principal" = true AND ae."IDEstructura" <> ''),
                 (SELECT min(e."IDEstructura") FROM "tbEstructura" e WHERE e."IDArticulo" = a."IDArticulo")) AS "IDEstructura",
        coalesce(a."TipoRuta", false) AS "TipoRuta", a."IDTipoRuta",
        coalesce((SELECT min(ar."IDRuta") FROM "tbArticuloRuta" ar WHERE ar."IDArticulo" = a."IDArticulo" AND ar."Principal" = true),
@@ -657,5 +657,5 @@ SELECT e."IDArticulo", e."IDEstrComp", e."IDComponente", coalesce(e."Cantidad", 
   JOIN "tbMaestroArticulo" a ON a."IDArticulo" = e."IDArticulo"
  WHERE coalesce(a."Fantasma", false) = true
    AND e."IDEstructura" = coalesce((SELECT min(ae."IDEstructura") FROM "tbArticuloEstructura" ae
-                                     WHERE ae."IDArticulo" = a."IDArticulo" AND ae."Principal" = true AND ae."IDEstructura" IS NOT NULL),
+                                     WHERE ae."IDArticulo" = a."IDArticulo" AND ae."Principal" = true AND ae."IDEstructura" <> ''),
                                     (SELECT min(e2."IDEstructura") FROM "tbEstructura" e2 WHERE e2."IDArticulo" = a."IDArticulo"));

@@ -75,7 +75,8 @@ CREATE VIEW "vNegEstructuraComponente" AS
            coalesce(e."Cantidad", 0) AS "Cantidad", coalesce(a."Compra", false) AS "Compra",
            coalesce(a."Venta", false) AS "Venta", coalesce(a."Fabrica", false) AS "Fabrica"
       FROM "tbArticuloEstructura" e
-      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = e."IDComponente";
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = e."IDComponente"
+     WHERE e."IDComponente" <> '';
 
 -- The suppliers of an article with their prices and group company data (purchase proposals).
 CREATE VIEW "vDisponibilidadArticuloProveedor" AS

@@ -22,7 +22,7 @@ SELECT s."IDArticulo", s."IDEstructura", max(s."DescEstructura") AS "DescEstruct
         UNION ALL
         SELECT e."IDArticulo", e."IDEstructura", NULL, NULL, false
           FROM "tbEstructura" e) s
- WHERE s."IDArticulo" IS NOT NULL AND s."IDEstructura" IS NOT NULL
+ WHERE s."IDArticulo" IS NOT NULL AND s."IDEstructura" <> ''
  GROUP BY s."IDArticulo", s."IDEstructura";
 
 -- The component lines of a structure (or of a structure type), with the component's description,

@@ -673,11 +673,11 @@ namespace Janus.Windows.GridEX
             return first == null ? FirstVisibleColumn() : first.Index;
         }
 
-        /// <summary>The current row, or null when the grid has none.</summary>
+        /// <summary>The current row; on an empty grid the new-record row (null when records can't be added).</summary>
         public GridEXRow GetRow()
         {
             int r = CurrentIndex;
-            if (r < 0) return null;
+            if (r < 0) return GetRow(-1);
             return GetRow(r);
         }
         /// <summary>The row at a position; -1 is the new-record row.</summary>

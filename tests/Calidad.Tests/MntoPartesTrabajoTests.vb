@@ -1,0 +1,47 @@
+' 041 MntoPartesTrabajo (Calidad y mantenimiento > Mantenimiento > Partes de Trabajo), in the
+' fixture's Shell session: a worker's labour on the work orders by date.
+Partial Public Class MntoMaestroTests
+
+    ''' <summary>
+    ''' The seeded mechanic reported 2 h on order OT000412 on 6 April 2026. The screen opens on today,
+    ''' where his labour grid is empty (its defaults are read from the new-record row); on that date it
+    ''' shows his line, and a line of 3 h typed on the order (its cells take typing while the order
+    ''' is open) is saved as his own labour (Tipo 5), of his trade, at his category's normal rate (25 an
+    ''' hour).
+    ''' </summary>
+    <Test()> Public Sub MntoPartesTrabajoMuestraElParteDelOperarioYGuardaUnaLineaDeManoDeObra()
+        Dim lineas As New Cyrinex.Expertis.Business.Mnto.MntoOTControlLinea
+        Dim form As SimpleMnto = DirectCast(Abrir("MNTOPATRAB"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"MNTOP1"})
+            Application.DoEvents()
+            Assert.AreEqual("Mecánico de turno", form.CurrentRow("DescOperario"), String.Join(" / ", Dialogos))
+            Dim mod_ As Grid = Control(Of Grid)(form, "GridMOD")
+            Assert.AreEqual(0, mod_.RowCount)
+
+            Control(Of Janus.Windows.CalendarCombo.CalendarCombo)(form, "cbxFechaControl").Value = #4/6/2026#
+            Application.DoEvents()
+            CollectionAssert.AreEqual({"410041"}, Campo(mod_, "IDMntoOTControl"))
+
+            ' The order and the hours, typed in the new-record row as a user does (the grid got the focus).
+            mod_.GetType().GetMethod("OnGotFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mod_, New Object() {EventArgs.Empty})
+            Pantallas.Escribir(mod_, -1, "NROT", "OT000412")
+            Pantallas.Escribir(mod_, mod_.Row, "TiempoOperario", "3")
+            mod_.UpdateData()
+            form.UpdateData()
+
+            Dim guardada As DataRow() = lineas.Filter(New NumberFilterItem("IDOT", 410041)).Select("TiempoOperario = 3")
+            Assert.AreEqual(1, guardada.Length, String.Join(" / ", Dialogos))
+            Assert.AreEqual("MNTOP1", guardada(0)("IDOperario"))
+            Assert.AreEqual(5, CInt(guardada(0)("Tipo")))
+            Assert.AreEqual("MEC", guardada(0)("IDOficio"))
+            Assert.AreEqual(25.0, CDbl(guardada(0)("TasaModA")))
+        Finally
+            For Each r As DataRow In lineas.Filter(New NumberFilterItem("IDOT", 410041)).Select("IDMntoOTControl <> 410041")
+                lineas.Delete(lineas.SelOnPrimaryKey(r("IDMntoOTControl")))
+            Next
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+End Class
