@@ -3,7 +3,8 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
 
 ' 019 ControlCaja, issue 25's last jobs: an article read at the till (TPV) becomes a line with its
 ' price, VAT and amount (077 AlbaranVentaLinea's rules); the till's orders (TPVPV) start an order of
-' the till; closing the till lists its payment methods by name and closes the till's session.
+' the till and price its lines the same way (077 PedidoVentaLinea's rules); closing the till lists
+' its payment methods by name and closes the till's session.
 <TestFixture()> Public Class CajaVentaTpv3Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -38,6 +39,17 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Assert.AreEqual("VEN086", form.CurrentRow("IDVendedorTPV"))
         Assert.AreEqual("TPV086CLI", form.CurrentRow("IDCliente"))
         Assert.IsTrue(Length(form.CurrentRow("NPedido")) > 0)
+    End Sub
+
+    ''' <summary>Two shirts typed at the till's order: the order line takes the price list's 10 and 20 (077 PedidoVentaLinea's rules).</summary>
+    <Test()> Public Sub PedidosEnCajaPoneElPrecioYElImporteDelArticuloLeido()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPVPV")
+        Pantallas.Control(Of System.Windows.Forms.Control)(form, "TxtCodigo").Text = "2*CAJ019-CAM"
+        Pantallas.SinMensajes(Sub() Pantallas.Control(Of System.Windows.Forms.Button)(form, "BtnAceptar").PerformClick())
+        Dim linea As DataRow = DirectCast(Pantallas.Campo(Of Grid)(form, "GrdTPV").DataSource, DataTable).Select("IDArticulo = 'CAJ019-CAM'")(0)
+        Assert.AreEqual(2, CDbl(linea("QPedida")))
+        Assert.AreEqual(10, CDbl(linea("Precio")), 0.0001)
+        Assert.AreEqual(20, CDbl(linea("Importe")), 0.0001)
     End Sub
 
     ''' <summary>Closing the till asks for its final count, listing the shop's card payment by name, and closes the till's session with it.</summary>
