@@ -57,15 +57,12 @@ Partial Public Class AlbaranVentaLinea
     End Sub
 
     ''' <summary>
-    ''' The line's amount as it is saved: quantity served times price per UdValoracion units, less
-    ''' Dto1, Dto2 and Dto3 one after the other; ImporteA and ImporteB at the header's rates (CambioA,
-    ''' CambioB; 1 without them).
+    ''' The line's amount as it is saved (ProcesoPedidoCompra.ImporteLinea of the quantity served);
+    ''' ImporteA and ImporteB at the header's rates (CambioA, CambioB; 1 without them).
     ''' </summary>
     Private Shared Sub CalcularImporte(ByVal current As IPropertyAccessor, ByVal header As IPropertyAccessor)
-        Dim ud As Double = Nz(current("UdValoracion"), 1)
-        If ud = 0 Then ud = 1
-        Dim importe As Double = Nz(current("QServida"), 0) * Nz(current("Precio"), 0) / ud
-        importe = importe * (1 - Nz(current("Dto1"), 0) / 100) * (1 - Nz(current("Dto2"), 0) / 100) * (1 - Nz(current("Dto3"), 0) / 100)
+        Dim importe As Double = ProcesoPedidoCompra.ImporteLinea(Nz(current("QServida"), 0), Nz(current("Precio"), 0), Nz(current("UdValoracion"), 1), _
+                        Nz(current("Dto1"), 0), Nz(current("Dto2"), 0), Nz(current("Dto3"), 0))
         current("Importe") = importe
         Dim cambioA As Double = 1, cambioB As Double = 1
         If Not header Is Nothing Then
