@@ -26,6 +26,16 @@
         Assert.AreEqual(-400.0, CDbl(form.Grid.GetRow(i).Cells("PorAplicar").Value))
     End Sub
 
+    <Test()> Public Sub CIRiesgoClteDaElRiesgoConsumidoYElQueQueda()
+        ' 148 CIRiesgoClte (Ventas > Riesgo): C115EXC, granted 100, holds an invoice of 500 not posted.
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIRIESGOCLTE"), CIMnto)
+        Pantallas.Control(Of AdvSearch)(form, "fwiCliente").Text = "C115EXC"
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(1, form.Grid.RowCount)
+        Assert.AreEqual(500.0, CDbl(form.Grid.GetRow(0).Cells("RiesgoConsumido").Value))
+        Assert.AreEqual(-400.0, CDbl(form.Grid.GetRow(0).Cells("RiesgoPendiente").Value))
+    End Sub
+
     <Test()> Public Sub BloqueoYDesbloqueoMasivoDeClientes()
         Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIBLOQUEOCLTES"), CIMnto)
         Pantallas.Control(Of AdvSearch)(form, "FwIIdCliente").Text = "C115EXC"
