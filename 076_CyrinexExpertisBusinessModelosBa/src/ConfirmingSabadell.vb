@@ -219,7 +219,7 @@ Public Class ConfirmingSabadell
                 Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(Format(FilaPagos("ImpVencimiento") * 100, StrDup(14, "0")), 14, True, False), services)
 
                 ' 8.- Signo del Importe
-                Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(TipoSigno, 1, True, False), services)
+                Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(TipoSigno, 1, False, False), services)
 
                 ' 9.- Abono en cuenta "Reservado para el banco"
                 Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(String.Empty, 8, True, False), services)
@@ -359,7 +359,7 @@ Public Class ConfirmingSabadell
             ' 4.- Importe total de la remesa (Total 14)
             Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(Format(ImporteTotal, StrDup(14, "0")), 14, True, False), services)
             ' 5.- Signo (Total 1)
-            Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(TipoSigno, 1, True, False), services)
+            Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(TipoSigno, 1, False, False), services)
             ' 6.- White space (Total 268)
             Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(String.Empty, 268, True, False), services)
 

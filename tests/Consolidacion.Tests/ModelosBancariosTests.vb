@@ -73,12 +73,8 @@ Imports Cyrinex.Expertis.Business.ModelosBancarios
         End Try
     End Sub
 
-    ' The confirming file of a payment remittance through 076's dispatcher: the own bank BCONF asks
-    ' for the standard format (TipoConfirming 0). Records of 249 positions: the header, the ordering
-    ' party, records 3 to 6 for each payment and the closing count and total in cents.
-    <Test()> Public Sub ElConfirmingSaleEnElFormatoDelBancoPropio()
-        Dim datos As New DataFicheros With {.IDProcess = Guid.NewGuid, .IDBancoPropio = "BCONF",
-                                            .TipoConfirming = Cyrinex.Expertis.Business.BusinessEnum.enumFichRemesaPago.ConfirmingFraPorVencer}
+    ' The payment remittance 95802's confirming file, in the format BCONF's TipoConfirming names.
+    Private Shared Function Confirming(ByVal datos As DataFicheros) As List(Of String)
         Using Expertis.TestSupport.TestSession.EnterCall()
             AdminData.Execute(String.Format("INSERT INTO xNumericCheck (IdProcess, IdEnlace) VALUES ('{0}', 958021), ('{0}', 958022)", datos.IDProcess), ExecuteCommand.ExecuteNonQuery, False)
         End Using
@@ -90,7 +86,38 @@ Imports Cyrinex.Expertis.Business.ModelosBancarios
                 AdminData.Execute(String.Format("DELETE FROM xNumericCheck WHERE IdProcess = '{0}'", datos.IDProcess), ExecuteCommand.ExecuteNonQuery, False)
             End Using
         End Try
-        Dim lineas As List(Of String) = (From r As DataRow In dt.Rows Select CStr(r("Linea"))).ToList()
+        Return (From r As DataRow In dt.Rows Select CStr(r("Linea"))).ToList()
+    End Function
+
+    ' Sabadell's format (TipoConfirming 6, a numeric customer code): each payment's record 2 carries its amount in cents and
+    ' then its sign, as the trailer its total.
+    <Test()> Public Sub ElConfirmingSabadellLlevaElSignoDeCadaImporte()
+        Dim datos As New DataFicheros With {.IDProcess = Guid.NewGuid, .IDBancoPropio = "BCONF",
+                                            .TipoConfirming = Cyrinex.Expertis.Business.BusinessEnum.enumFichRemesaPago.ConfirmingFraPorVencer}
+        Using Expertis.TestSupport.TestSession.EnterCall()
+            AdminData.Execute("UPDATE tbMaestroBancoPropio SET TipoConfirming = '6', IDClienteConfirmingProntoPago = '123' WHERE IDBancoPropio = 'BCONF'", ExecuteCommand.ExecuteNonQuery, False)
+        End Using
+        Dim lineas As List(Of String)
+        Try
+            lineas = Confirming(datos)
+        Finally
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                AdminData.Execute("UPDATE tbMaestroBancoPropio SET TipoConfirming = '0', IDClienteConfirmingProntoPago = 'CONF000123' WHERE IDBancoPropio = 'BCONF'", ExecuteCommand.ExecuteNonQuery, False)
+            End Using
+        End Try
+        Dim importes = (From l In lineas Where l.StartsWith("2") Select l.Substring(66, 15)).ToList()
+        CollectionAssert.AreEquivalent({"00000000121050+", "00000000030000+"}, importes)
+        ' The trailer: the remittance's total and its sign.
+        Assert.AreEqual("00000000151050+", lineas.Last().Substring(17, 15))
+    End Sub
+
+    ' The confirming file of a payment remittance through 076's dispatcher: the own bank BCONF asks
+    ' for the standard format (TipoConfirming 0). Records of 249 positions: the header, the ordering
+    ' party, records 3 to 6 for each payment and the closing count and total in cents.
+    <Test()> Public Sub ElConfirmingSaleEnElFormatoDelBancoPropio()
+        Dim datos As New DataFicheros With {.IDProcess = Guid.NewGuid, .IDBancoPropio = "BCONF",
+                                            .TipoConfirming = Cyrinex.Expertis.Business.BusinessEnum.enumFichRemesaPago.ConfirmingFraPorVencer}
+        Dim lineas As List(Of String) = Confirming(datos)
         Assert.AreEqual("12345634567", String.Concat(From l In lineas Select l(0)))
         For Each l As String In lineas
             Assert.AreEqual(249, l.Length, l)

@@ -20,3 +20,18 @@ SELECT k."IdProcess" AS "IDProcess", p."IDPago", p."IDRemesa", r."FechaRemesa",
   LEFT JOIN "tbMaestroProveedor" pr ON pr."IDProveedor" = p."IDProveedor"
   LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = pr."IDPais"
   LEFT JOIN "tbFacturaCompraCabecera" f ON f."IDFactura" = p."IDFactura";
+
+-- Sabadell's confirming file (ConfirmingSabadell, TipoConfirming 6): the same payments with the
+-- currency's and the country's ISO codes and the supplier's kind of identity document.
+CREATE OR REPLACE VIEW "frmPagoContGenerarFichSabadell" AS
+SELECT k."IdProcess" AS "IDProcess", p."IDPago", r."FechaRemesa", m."CodigoISO" AS "MonedaISO",
+       pr."RazonSocial" AS "DescBeneficiario", pr."CifProveedor" AS "CIF", pr."TipoDocIdentidad",
+       pr."Direccion" AS "DireccionPago", pr."Poblacion" AS "PoblacionPago", pr."CodPostal", pa."CodigoISO",
+       CAST(NULL AS varchar(34)) AS "CodigoIBAN", CAST(NULL AS varchar(11)) AS "Swift",
+       p."NFactura", p."ImpVencimiento", p."FechaVencimiento"
+  FROM "xNumericCheck" k
+  JOIN "tbPago" p ON p."IDPago" = k."IdEnlace"
+  LEFT JOIN "tbRemesaPago" r ON r."IDRemesa" = p."IDRemesa"
+  LEFT JOIN "tbMaestroMoneda" m ON m."IDMoneda" = p."IDMoneda"
+  LEFT JOIN "tbMaestroProveedor" pr ON pr."IDProveedor" = p."IDProveedor"
+  LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = pr."IDPais";
