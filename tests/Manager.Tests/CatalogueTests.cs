@@ -136,6 +136,35 @@ namespace Manager.Tests
         }
 
         [Test]
+        public void AnEnumerationMemberIsAddedRenamedAndDeleted()
+        {
+            // EnumsViewModel.AddNewEntityBase, then its Name, Member and Value fields.
+            var member = new EnumUIModel();
+            member.InitialiseNewData();
+            member.EnumName = "enumConsola";
+            member.EnumMember = "Primero";
+            member.Value = 1;
+            Assert.IsTrue(member.IsValid);
+            Save();
+
+            // A member without translations may still be renamed.
+            var saved = new EnumUIModel(ReadBack<Enumerate>(e => e.NombEnum == "enumConsola"));
+            saved.EnumMember = "Segundo";
+            saved.Value = 2;
+            Save();
+
+            Enumerate renamed = ReadBack<Enumerate>(e => e.NombEnum == "enumConsola");
+            Assert.AreEqual("Segundo", renamed.NombMiembro);
+            Assert.AreEqual(2, renamed.Valor);
+            Assert.AreEqual(1, ModelRepository.GetList<Enumerate>(e => e.NombEnum == "enumConsola").Count());
+
+            // MasterDetailViewModel.DeleteCurrentSelectedItem.
+            ModelRepository.DeleteModel(renamed);
+            Save();
+            Assert.IsNull(ReadBack<Enumerate>(e => e.NombEnum == "enumConsola"));
+        }
+
+        [Test]
         public void ATextsDesignTextIsSavedAndAnEmptiedTranslationIsDeleted()
         {
             Guid textId = new Guid("20300000-0000-0000-0000-000000000001");

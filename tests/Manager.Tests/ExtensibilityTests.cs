@@ -1,4 +1,6 @@
 using System;
+using System.Collections.Generic;
+using System.IO;
 using System.Linq;
 using Cyrinex.Expertis.Engine;
 using Cyrinex.Expertis.Engine.BE;
@@ -14,8 +16,8 @@ namespace Manager.Tests
 {
     /// <summary>
     /// Processes and their tasks (ProcessViewModel, ProcessConfigViewModel, ExtensionHelper), the
-    /// business assemblies the clients update (BusinessesViewModel) and the alerts
-    /// (AlertsViewModel): what they do below their windows.
+    /// business assemblies the clients update (BusinessesViewModel), the server's files
+    /// (DllUpdatesViewModel) and the alerts (AlertsViewModel): what they do below their windows.
     /// </summary>
     [TestFixture]
     public class ExtensibilityTests : ConsoleFixture
@@ -84,6 +86,33 @@ namespace Manager.Tests
             ModelRepository.DeleteModel(saved);
             Save();
             Assert.IsNull(ReadBack<Business>(b => b.Assembly == "Expertis.Business.Consola"));
+        }
+
+        [Test]
+        public void AnAssemblyUploadedIsWrittenOnTheServerAndListedWithItsDate()
+        {
+            // DllUpdatesViewModel: an assembly picked (AddItem), then Accept; an error would show
+            // the console's error dialog, closed here so that the test fails instead of waiting.
+            string local = Path.Combine(Path.GetTempPath(), "Consola.Subida.dll");
+            File.WriteAllBytes(local, new byte[] { 1, 2, 3 });
+            DateTime written = new DateTime(2026, 1, 2, 3, 4, 5, DateTimeKind.Utc);
+            File.SetLastWriteTimeUtc(local, written);
+            var model = new LibrariesModel();
+            var dialogs = new List<string>();
+            using (var answer = new System.Windows.Forms.Timer { Interval = 200, Enabled = true })
+            {
+                answer.Tick += (s, e) => System.Windows.Forms.Application.OpenForms.Cast<System.Windows.Forms.Form>()
+                    .Where(f => f.Modal).ToList().ForEach(f => { dialogs.Add(f.Text); f.Close(); });
+                model.UpdateAndRecycle(new List<ExpertisFile> { model.GetExpertisFile(new FileInfo(local), ExpertisFileType.Assembly) });
+            }
+            Assert.IsEmpty(dialogs);
+
+            var onServer = model.RemoteServerLibraries(ExpertisFileType.Assembly).Single(b => Path.GetFileName(b.Assembly) == "Consola.Subida.dll");
+            Assert.AreEqual(written, onServer.LastWriteTimeUtc);
+            string uploaded = Path.Combine(Global.GetServerAppPath(), "Consola.Subida.dll");
+            CollectionAssert.AreEqual(new byte[] { 1, 2, 3 }, File.ReadAllBytes(uploaded));
+            File.Delete(uploaded);
+            File.Delete(local);
         }
 
         [Test]

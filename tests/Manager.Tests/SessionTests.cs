@@ -12,7 +12,8 @@ namespace Manager.Tests
 {
     /// <summary>
     /// The sessions: the active ones (ActiveSessionsViewModel, through the engine's
-    /// ManagerService.GetSessions) and the register of logins (SessionAuditViewModel).
+    /// ManagerService.GetSessions), the register of logins (SessionAuditViewModel) and of the
+    /// accesses to audited entities (EntityAuditViewModel).
     /// </summary>
     [TestFixture]
     public class SessionTests : ConsoleFixture
@@ -37,6 +38,29 @@ namespace Manager.Tests
             Assert.AreEqual("admin", own.UserName);
             Assert.AreEqual((int)AccessStatus.Success, own.Status);
             Assert.IsNull(own.LogoutTime);
+        }
+
+        [Test]
+        public void AnAuditedEntitysReadIsInTheRegisterOfEntityAccesses()
+        {
+            // EntitiesViewModel's detail: the entity's audit switch.
+            new EntityUIModel(ModelRepository.GetModel<Entity>(e => e.Entidad == "TipoArticulo")).LogRequired = true;
+            Save();
+
+            // A screen of the entity reads its first record through the engine.
+            DateTime start = DateTime.Now.AddSeconds(-1);
+            new DataEngine().RetrieveFormData(DataProviderActions.GoFirst, new RetrieveData { EntityName = "TipoArticulo" }, null, null);
+
+            // EntityAuditViewModel.GetEntityList.
+            ModelRepository.Clear();
+            EntityAccessLogViewUIModel read = ModelRepository.GetList<EntityAccessLogView>()
+                .Select(log => new EntityAccessLogViewUIModel(log)).Single(l => l.Entity == "TipoArticulo" && l.DateTime >= start);
+            Assert.AreEqual("admin", read.User);
+            Assert.AreEqual((int)EntityAccessMode.Read, read.Access);
+            StringAssert.StartsWith("IDTipo = ", read.RegistryAccessed);
+
+            new EntityUIModel(ModelRepository.GetModel<Entity>(e => e.Entidad == "TipoArticulo")).LogRequired = false;
+            Save();
         }
     }
 }
