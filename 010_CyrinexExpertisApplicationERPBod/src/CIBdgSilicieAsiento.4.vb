@@ -86,6 +86,8 @@ Partial Public Class CIBdgSilicieAsiento
 
         If asientos.Count() > 0 Then
 
+            Dim frmMotivo As New frmMotivoAnulacion
+            If frmMotivo.AbrirFormulario() <> DialogResult.OK Then Exit Sub
             Dim dataControl As Cyrinex.Expertis.Business.General.LogProcess = Nothing
 
             Try
@@ -96,7 +98,7 @@ Partial Public Class CIBdgSilicieAsiento
                 ' pending entries are generated after the annulment, as the confirmation message
                 ' in AccionModificacionAsientoContable describes.
                 Dim objDataEnviado As New DataAsientoEnvioAnulacion(asientos.ToArray(), SilicieTipoOperacion.Anulado, _
-                                                                    blnModoTest, String.Empty, String.Empty, blnModificacion)
+                                                                    blnModoTest, frmMotivo.GetMotivoAnulacion, frmMotivo.GetObservaciones, blnModificacion)
 
                 dataControl = AnulacionModificacionAsiento.AnulacionModificacionAsientoContable(objDataEnviado)
 

@@ -2,7 +2,10 @@
 // control system), which can't be reached here: a local HttpListener that answers the e-DA
 // submission (Ie815V32: CD815A in, CD801A or the refusal CD704A out) and its cancellation
 // (Ie810V32: CD810A in, CD810A confirmation or CD704A out) and the consignee's report of receipt
-// (Ie818V32: CD818A in, CD818A acknowledgement or CD704A out) as the program's proxies send them.
+// (Ie818V32: CD818A in, CD818A acknowledgement or CD704A out) as the program's proxies send them;
+// and the internal e-DA, for movements inside the country: its submission (Ie115V1: IE115 in,
+// IE101 or the refusal IE104 out), its cancellation (Ie110V1: IE110 in, IE110 or IE104 out) and
+// its report of receipt (Ie118V1: IE118 in, IE118 or IE104 out).
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -16,6 +19,9 @@ using System.Xml.Serialization;
 using Ie815 = Cyrinex.Expertis.Business.EMCS.IE815_DAA_Intra;
 using Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra;
 using Ie818 = Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra;
+using Ie115 = Cyrinex.Expertis.Business.EMCS.IE115_DAA_Inter;
+using Ie110 = Cyrinex.Expertis.Business.EMCS.IE110_DAA_Cancel_Inter;
+using Ie118 = Cyrinex.Expertis.Business.EMCS.IE118_CertRecep_Inter;
 
 namespace AeatEmcs
 {
@@ -45,6 +51,7 @@ namespace AeatEmcs
     {
         const string NsSoap = "http://schemas.xmlsoap.org/soap/envelope/";
         const string NsBase = "https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aeat/dit/adu/adi1/emcssw/";
+        const string NsInterno = "https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aeat/dit/adu/adi0/emcs/sw/";
         const string Receptor = "NDEA.ES";
 
         readonly HttpListener listener = new HttpListener();
@@ -122,20 +129,23 @@ namespace AeatEmcs
                 case "CD815A": respuesta = Presentar(Leer<Ie815.CD815AType>(peticion, "Ie815V32Ent.xsd")); break;
                 case "CD810A": respuesta = Cancelar(Leer<Ie810.CD810AType>(peticion, "Ie810V32Ent.xsd")); break;
                 case "CD818A": respuesta = Recepcion(Leer<Ie818.CD818AType>(peticion, "Ie818V32Ent.xsd")); break;
+                case "IE115": respuesta = PresentarInterno(Leer<Ie115.IE115Tipo>(peticion, "Ie115V1Ent.xsd", NsInterno)); break;
+                case "IE110": respuesta = CancelarInterno(Leer<Ie110.IE110Tipo>(peticion, "Ie110V1Ent.xsd", NsInterno)); break;
+                case "IE118": respuesta = RecepcionInterna(Leer<Ie118.IE118Tipo>(peticion, "Ie118V1Ent.xsd", NsInterno)); break;
                 default: Responder(ctx, 500, Fallo("soap:Client", "Operación no reconocida: " + peticion.LocalName)); return;
             }
             Responder(ctx, 200, respuesta);
         }
 
-        static T Leer<T>(XmlElement elemento, string esquema)
+        static T Leer<T>(XmlElement elemento, string esquema, string ns = NsBase)
         {
-            var s = new XmlSerializer(typeof(T), new XmlRootAttribute(elemento.LocalName) { Namespace = NsBase + esquema });
+            var s = new XmlSerializer(typeof(T), new XmlRootAttribute(elemento.LocalName) { Namespace = ns + esquema });
             using (var r = new XmlNodeReader(elemento)) return (T)s.Deserialize(r);
         }
 
-        static string Escribir(object o, string elemento, string esquema)
+        static string Escribir(object o, string elemento, string esquema, string ns = NsBase)
         {
-            var s = new XmlSerializer(o.GetType(), new XmlRootAttribute(elemento) { Namespace = NsBase + esquema });
+            var s = new XmlSerializer(o.GetType(), new XmlRootAttribute(elemento) { Namespace = ns + esquema });
             var sb = new StringBuilder();
             using (var w = XmlWriter.Create(sb, new XmlWriterSettings { OmitXmlDeclaration = true })) s.Serialize(w, o);
             return sb.ToString();
@@ -338,6 +348,143 @@ namespace AeatEmcs
                 }
             };
             return Sobre(Escribir(respuesta, "CD818A", "Ie818V32Sal.xsd"));
+        }
+
+        // Internal e-DA: refused without the consignor's NIF, without a local reference, without
+        // items, without the consignee's NIF for the destinations that need it (01, 02) or with a
+        // local reference its consignor already used; else registered under a new ARC.
+        string PresentarInterno(Ie115.IE115Tipo msg)
+        {
+            var borrador = msg.Cuerpo == null ? null : msg.Cuerpo.BorradorEad;
+            var expedidor = borrador == null || borrador.DatosExpedidor == null ? null : borrador.DatosExpedidor.ExpedidorNif;
+            var expedicion = borrador == null ? null : borrador.DatosExpedicion;
+            var lrn = expedicion == null ? null : expedicion.NumeroReferencia;
+            var destino = borrador == null ? null : borrador.DatosDestinatario;
+            var errores = new List<Tuple<string, string>>();
+            if (string.IsNullOrEmpty(expedidor)) errores.Add(Tuple.Create("DatosExpedidor/ExpedidorNif", "Falta el NIF del expedidor."));
+            if (string.IsNullOrEmpty(lrn)) errores.Add(Tuple.Create("DatosExpedicion/NumeroReferencia", "Falta el número de referencia local."));
+            if (borrador == null || borrador.Partida == null || borrador.Partida.Length == 0) errores.Add(Tuple.Create("Partida", "El documento no tiene partidas."));
+            if (destino != null && (destino.TipoDestino == "01" || destino.TipoDestino == "02") && string.IsNullOrEmpty(destino.DestinatarioNif))
+                errores.Add(Tuple.Create("DatosDestinatario/DestinatarioNif", "El tipo de destino exige destinatario."));
+            lock (bloqueo)
+            {
+                if (!string.IsNullOrEmpty(lrn) && documentos.Values.Any(d => d.Expedidor == expedidor && d.ReferenciaLocal == lrn))
+                    errores.Add(Tuple.Create("DatosExpedicion/NumeroReferencia", "El expedidor ya presentó un documento con esa referencia local."));
+            }
+            var cab = CabeceraInterna(msg.Cabecera);
+            if (errores.Count > 0)
+            {
+                var rechazo = new Ie115.IE104Tipo
+                {
+                    Cabecera = cab,
+                    Cuerpo = new Ie115.CuerpoTipo2 { MensajeRechazo = new Ie115.MensajeRechazoTipo { Atributos = new Ie115.AtributosTipo { NumeroReferencia = lrn }, ErrorFuncional = errores.Select(e => new Ie115.ErrorFuncionalTipo { CodigoError = "12", PosicionError = e.Item1, MotivoError = e.Item2 }).ToArray() } }
+                };
+                return Sobre(Escribir(rechazo, "IE104", "Ie104V1Sal.xsd", NsInterno));
+            }
+            var registrado = new DocumentoRegistrado { Arc = NuevoArc(), Expedidor = expedidor, ReferenciaLocal = lrn, Destinatario = destino == null ? null : destino.DestinatarioNif, FechaValidacion = DateTime.Now };
+            lock (bloqueo) documentos[registrado.Arc] = registrado;
+            var aceptado = new Ie115.IE101Tipo
+            {
+                Cabecera = cab,
+                Cuerpo = new Ie115.CuerpoTipo1
+                {
+                    Ead = new Ie115.EadTipo
+                    {
+                        DatosAceptacion = new Ie115.DatosAceptacionTipo { Arc = registrado.Arc, ArcSecuencia = registrado.Secuencia.ToString(), Csv = "CSV" + registrado.Arc, FechaValidacion = registrado.FechaValidacion.Date, HoraValidacion = registrado.FechaValidacion },
+                        DatosExpedicion = new Ie115.DatosExpedicionTipo1 { NumeroReferencia = lrn, TipoOrigen = expedicion.TipoOrigen, RegimenFiscal = expedicion.RegimenFiscal, AutoridadFiscal = expedicion.AutoridadFiscal, FechaExpedicion = expedicion.FechaExpedicion, HoraExpedicion = registrado.FechaValidacion }
+                    }
+                }
+            };
+            return Sobre(Escribir(aceptado, "IE101", "Ie101V1Sal.xsd", NsInterno));
+        }
+
+        Ie115.CabeceraTipo CabeceraInterna(Ie115.CabeceraTipo peticion)
+        {
+            var ahora = DateTime.Now;
+            return new Ie115.CabeceraTipo { EmisorMensaje = Receptor, NombreEmisor = "AEAT", ReceptorMensaje = peticion == null ? null : peticion.EmisorMensaje, FechaPreparacion = ahora.Date, HoraPreparacion = ahora.ToString("HH:mm:ss"), IdentificadorMensaje = NuevoIdentificador(), IdentificadorRelacionado = peticion == null ? null : peticion.IdentificadorMensaje };
+        }
+
+        // Internal cancellation: only of an internal e-DA the service registered and that is still
+        // accepted, and with its reason.
+        string CancelarInterno(Ie110.IE110Tipo msg)
+        {
+            var can = msg.Cuerpo == null ? null : msg.Cuerpo.CancelacionEad;
+            var arc = can == null || can.Documento == null ? null : can.Documento.Arc;
+            var motivo = can == null || can.Cancelacion == null ? null : can.Cancelacion.CodigoRazonCancelacion;
+            string error = null, donde = null;
+            DocumentoRegistrado doc = null;
+            lock (bloqueo)
+            {
+                if (string.IsNullOrEmpty(arc) || !documentos.TryGetValue(arc, out doc)) { error = "No existe ningún documento con ese ARC."; donde = "Documento/Arc"; }
+                else if (doc.Estado != EstadoDocumento.Aceptado) { error = "El documento no está en un estado que permita su anulación."; donde = "Documento/Arc"; }
+                else if (string.IsNullOrEmpty(motivo)) { error = "Falta el motivo de la anulación."; donde = "Cancelacion/CodigoRazonCancelacion"; }
+                else { doc.Estado = EstadoDocumento.Cancelado; doc.MotivoCancelacion = motivo; }
+            }
+            var ahora = DateTime.Now;
+            var cab = new Ie110.CabeceraTipo { EmisorMensaje = Receptor, NombreEmisor = "AEAT", ReceptorMensaje = msg.Cabecera == null ? null : msg.Cabecera.EmisorMensaje, FechaPreparacion = ahora.Date, HoraPreparacion = ahora.ToString("HH:mm:ss"), IdentificadorMensaje = NuevoIdentificador(), IdentificadorRelacionado = msg.Cabecera == null ? null : msg.Cabecera.IdentificadorMensaje };
+            if (error != null)
+            {
+                var rechazo = new Ie110.IE104Tipo
+                {
+                    Cabecera = cab,
+                    Cuerpo = new Ie110.CuerpoTipo2 { MensajeRechazo = new Ie110.MensajeRechazoTipo { Atributos = new Ie110.AtributosTipo2 { Arc = arc }, ErrorFuncional = new[] { new Ie110.ErrorFuncionalTipo { CodigoError = "12", PosicionError = donde, MotivoError = error, ValorOriginal = arc } } } }
+                };
+                return Sobre(Escribir(rechazo, "IE104", "Ie104V1Sal.xsd", NsInterno));
+            }
+            var respuesta = new Ie110.IE110Tipo1
+            {
+                Cabecera = cab,
+                Cuerpo = new Ie110.CuerpoTipo1
+                {
+                    CancelacionEad = new Ie110.CancelacionEadTipo1
+                    {
+                        Atributos = new Ie110.AtributosTipo1 { Csv = "CSVC" + arc, FechaValidacion = ahora.Date, FechaValidacionSpecified = true, HoraValidacion = ahora, HoraValidacionSpecified = true },
+                        Documento = new Ie110.DocumentoTipo1 { Arc = arc },
+                        Cancelacion = new Ie110.CancelacionTipo1 { CodigoRazonCancelacion = motivo }
+                    }
+                }
+            };
+            return Sobre(Escribir(respuesta, "IE110", "Ie110V1Sal.xsd", NsInterno));
+        }
+
+        // Internal report of receipt: as the intra-community one, of an open internal e-DA.
+        string RecepcionInterna(Ie118.IE118Tipo msg)
+        {
+            var informe = msg.Cuerpo == null ? null : msg.Cuerpo.AceptacionORechazo;
+            var arc = informe == null || informe.Documento == null ? null : informe.Documento.Arc;
+            string error = null;
+            DocumentoRegistrado doc = null;
+            lock (bloqueo)
+            {
+                if (string.IsNullOrEmpty(arc) || !documentos.TryGetValue(arc, out doc)) error = "No existe ningún documento con ese ARC.";
+                else if (doc.Estado != EstadoDocumento.Aceptado) error = "El documento no está en un estado que permita el certificado de recepción.";
+                else if (informe.Recepcion == null || string.IsNullOrEmpty(informe.Recepcion.ResultadoRecepcion)) error = "Falta la conclusión de la recepción.";
+                else { doc.Estado = EstadoDocumento.Recibido; doc.ConclusionRecepcion = informe.Recepcion.ResultadoRecepcion; }
+            }
+            var ahora = DateTime.Now;
+            var cab = new Ie118.CabeceraTipo { EmisorMensaje = Receptor, NombreEmisor = "AEAT", ReceptorMensaje = msg.Cabecera == null ? null : msg.Cabecera.EmisorMensaje, FechaPreparacion = ahora.Date, HoraPreparacion = ahora.ToString("HH:mm:ss"), IdentificadorMensaje = NuevoIdentificador(), IdentificadorRelacionado = msg.Cabecera == null ? null : msg.Cabecera.IdentificadorMensaje };
+            if (error != null)
+            {
+                var rechazo = new Ie118.IE104Tipo
+                {
+                    Cabecera = cab,
+                    Cuerpo = new Ie118.CuerpoTipo2 { MensajeRechazo = new Ie118.MensajeRechazoTipo { Atributos = new Ie118.AtributosTipo2 { Arc = arc }, ErrorFuncional = new[] { new Ie118.ErrorFuncionalTipo { CodigoError = "12", PosicionError = "Documento/Arc", MotivoError = error, ValorOriginal = arc } } } }
+                };
+                return Sobre(Escribir(rechazo, "IE104", "Ie104V1Sal.xsd", NsInterno));
+            }
+            var respuesta = new Ie118.IE118Tipo1
+            {
+                Cabecera = cab,
+                Cuerpo = new Ie118.CuerpoTipo1
+                {
+                    AceptacionORechazo = new Ie118.AceptacionORechazoTipo1
+                    {
+                        Atributos = new Ie118.AtributosTipo1 { Csv = "CSVR" + arc, FechaValidacion = ahora.Date, HoraValidacion = ahora },
+                        Documento = new Ie118.DocumentoTipo1 { Arc = arc, ArcSecuencia = doc.Secuencia.ToString() }
+                    }
+                }
+            };
+            return Sobre(Escribir(respuesta, "IE118", "Ie118V1Sal.xsd", NsInterno));
         }
 
         static string XmlEnum(Enum valor)

@@ -23,6 +23,9 @@ Public NotInheritable Class Agencia
             If dr("IDCodigo").ToString.StartsWith("Ie815") Then dr("DescCodigo") = Servidor.UrlOperacion("Ie815V32")
             If dr("IDCodigo").ToString.StartsWith("Ie810") Then dr("DescCodigo") = Servidor.UrlOperacion("Ie810V32")
             If dr("IDCodigo").ToString.StartsWith("Ie818") Then dr("DescCodigo") = Servidor.UrlOperacion("Ie818V32")
+            If dr("IDCodigo").ToString.StartsWith("Ie115") Then dr("DescCodigo") = Servidor.UrlOperacion("Ie115V1")
+            If dr("IDCodigo").ToString.StartsWith("Ie110") Then dr("DescCodigo") = Servidor.UrlOperacion("Ie110V1")
+            If dr("IDCodigo").ToString.StartsWith("Ie118") Then dr("DescCodigo") = Servidor.UrlOperacion("Ie118V1")
         Next
         codigos.Update(dt)
         mCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "emcs-" & Guid.NewGuid.ToString("N"))
@@ -46,15 +49,16 @@ Public NotInheritable Class Agencia
         If IO.Directory.Exists(mCarpeta) Then IO.Directory.Delete(mCarpeta, True)
     End Sub
 
-    ' A new document like the seeded e-DA, under its own number (the agency refuses a local
-    ' reference its consignor already sent), with its line; saved through its business objects.
-    Public Shared Function NuevoDAA(ByVal ndaa As String) As Guid
-        Dim modeloID As New Guid("e7100000-0000-0000-0000-000000000001")
+    ' A new document like a seeded e-DA (the intra-community one unless another is named), under its
+    ' own number (the agency refuses a local reference its consignor already sent), with its line;
+    ' saved through its business objects.
+    Public Shared Function NuevoDAA(ByVal ndaa As String, Optional ByVal modelo As String = "e7100000-0000-0000-0000-000000000001") As Guid
+        Dim modeloID As New Guid(modelo)
         Dim cab As New BdgDAACabecera
-        Dim modelo As DataTable = cab.SelOnPrimaryKey(modeloID)
-        Dim dt As DataTable = modelo.Clone
+        Dim origen As DataTable = cab.SelOnPrimaryKey(modeloID)
+        Dim dt As DataTable = origen.Clone
         Dim dr As DataRow = dt.NewRow
-        dr.ItemArray = modelo.Rows(0).ItemArray
+        dr.ItemArray = origen.Rows(0).ItemArray
         Dim id As Guid = Guid.NewGuid
         dr("IDDaa") = id
         dr("NDaa") = ndaa

@@ -43,6 +43,50 @@ Imports Cyrinex.Expertis.Engine.UI
         End Try
     End Sub
 
+    ' The same for an internal e-DA (a movement inside the country: IE115, its cancellation IE110).
+    <Test()> Public Sub BdgMntoDAASEnviaElDAAInternoYDespuesSuAnulacion()
+        If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
+        Dim id As Guid = Agencia.NuevoDAA("DAAI025-T1", "e7100000-0000-0000-0000-000000000002")
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {id}))
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Enviar DAA Interno", Function(f, t) System.Windows.Forms.DialogResult.OK)
+            Assert.AreEqual(0, textos.Count, String.Join(" | ", textos))
+            Dim arc As String = form.CurrentRow("AadReferenceCode") & String.Empty
+            Assert.IsTrue(mAgencia.Servidor.Documentos.ContainsKey(arc), "ARC de la agencia en pantalla: " & arc)
+            StringAssert.StartsWith("CSV", form.CurrentRow("CertificadoElectronico") & String.Empty)
+
+            form.CurrentRow("CodigoCancelacion") = "1"
+            textos = Pantallas.Accion(form, "Enviar Cancelación DAA Interno", Function(f, t) System.Windows.Forms.DialogResult.OK)
+            Assert.AreEqual(0, textos.Count, String.Join(" | ", textos))
+            Assert.AreEqual(AeatEmcs.EstadoDocumento.Cancelado, mAgencia.Servidor.Documentos(arc).Estado)
+            StringAssert.StartsWith("CSVC", form.CurrentRow("CertificadoElectronicoCancelacion") & String.Empty)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ' The consignee's report of receipt of an internal e-DA (IE118), as the receipt dialog of the
+    ' screen sends it (025 ServiciosEMCS, the user's certificate): the agency closes the movement
+    ' and the document keeps the receipt and its electronic certificate.
+    <Test()> Public Sub ElCertificadoDeRecepcionDeUnDAAInternoLoCierra()
+        If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
+        Dim id As Guid = Agencia.NuevoDAA("DAAI025-T2", "e7100000-0000-0000-0000-000000000002")
+        Dim servicios As New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS
+        Dim log As Cyrinex.Expertis.Business.General.LogProcess = servicios.EnvioDAAInterno(id, "DAAI025-T2")
+        Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
+        Dim cab As New BdgDAACabecera
+        Dim arc As String = cab.SelOnPrimaryKey(id).Rows(0)("AadReferenceCode") & String.Empty
+        Dim lineas As DataTable = New BdgDAALinea().Filter(New FilterItem("IDDaa", id))
+        lineas.Columns.Add("IndicadorExcesoDefecto", GetType(Integer))
+        log = servicios.EnvioCertificadoRecepcionMercanciasInterno(New DataCertificadoRecepcionMercancias(id, New Date(2026, 12, 4), "1", "Conforme", String.Empty, lineas))
+        Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
+        Assert.AreEqual(AeatEmcs.EstadoDocumento.Recibido, mAgencia.Servidor.Documentos(arc).Estado)
+        Dim dr As DataRow = cab.SelOnPrimaryKey(id).Rows(0)
+        Assert.AreEqual("1", dr("ResultadoRecepcion"))
+        Assert.AreEqual("CSVR" & arc, dr("CertificadoElectronicoRc"))
+    End Sub
+
     <Test()> Public Sub BdgMntoDAASMuestraElDAAConSusLineasYGuardaUnCambio()
         Dim id As New Guid("e7100000-0000-0000-0000-000000000001")
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)

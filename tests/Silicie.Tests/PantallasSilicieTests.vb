@@ -133,6 +133,32 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The ledger's "Cargar Asientos" loads the period's stock movements of the establishment (its dialog
+    ''' given the period and accepted) as pending entries, which the ledger then lists.
+    ''' </summary>
+    <Test()> Public Sub LibroCargaLosMovimientosDelPeriodoComoAsientosPendientes()
+        Dim form As CIMnto = Nothing
+        Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("BDGSILASIENTO"), CIMnto))
+        Try
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Cargar Asientos",
+                Function(f, texto)
+                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.BodegaSilicie.frmCargarMovimientosSilicie Then
+                        Pantallas.Campo(Of CalendarBox)(f, "cbxFechaDesde").Value = #5/1/2026#
+                        Pantallas.Campo(Of CalendarBox)(f, "cbxFechaHasta").Value = #5/31/2026#
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(f, "BtnAceptar").PerformClick()
+                    End If
+                    Return DialogResult.OK
+                End Function)
+            CollectionAssert.Contains(textos, "Proceso finalizado.")
+            Dim filas() As DataRow = DirectCast(form.Grid.DataSource, DataTable).Select("TipoDocumento = " & CInt(enumBdgTipoDocumento.bdgtpdoMovimiento))
+            CollectionAssert.AreEquivalent({"A01", "A02"}, filas.Select(Function(r) CStr(r("TipoMovimiento"))))
+            Assert.IsTrue(filas.All(Function(r) CInt(r("EstadoEnvio")) = CInt(SilicieEstadoEnvioMvto.NoEnviado)))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>The query of entries at the agency opens with the company's NIF and the establishment's SYNOLOR chosen.</summary>
     <Test()> Public Sub ConsultaDeAsientosAbreConElEstablecimiento()
         Dim form As Form = Pantallas.Abrir("BDGSILCONSASI")

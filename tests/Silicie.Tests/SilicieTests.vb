@@ -34,7 +34,7 @@
         If mCarpeta IsNot Nothing AndAlso IO.Directory.Exists(mCarpeta) Then IO.Directory.Delete(mCarpeta, True)
     End Sub
 
-    Private Shared Sub Parametro(ByVal id As String, ByVal valor As String)
+    Friend Shared Sub Parametro(ByVal id As String, ByVal valor As String)
         Dim p As New BdgSilicieParametro
         Dim dt As DataTable = p.SelOnPrimaryKey(id)
         dt.Rows(0)("Valor") = valor
@@ -42,7 +42,7 @@
     End Sub
 
     ''' <summary>A new pending entry like the seeded one, under the establishment's next reference.</summary>
-    Private Shared Function NuevoAsiento(ByVal tipoMovimiento As String, ByVal cantidad As Double) As Guid
+    Friend Shared Function NuevoAsiento(ByVal tipoMovimiento As String, ByVal cantidad As Double) As Guid
         Dim bo As New BdgSilicieAsiento
         Dim modelo As DataTable = bo.SelOnPrimaryKey(AsientoModelo)
         Dim dt As DataTable = modelo.Clone
@@ -59,12 +59,12 @@
         Return id
     End Function
 
-    Private Shared Function Asiento(ByVal id As Guid) As DataRow
+    Friend Shared Function Asiento(ByVal id As Guid) As DataRow
         Return New BdgSilicieAsiento().SelOnPrimaryKey(id).Rows(0)
     End Function
 
     ''' <summary>The state the ledger shows for the entry (its EstadoEnvio).</summary>
-    Private Shared Function Estado(ByVal id As Guid) As Integer
+    Friend Shared Function Estado(ByVal id As Guid) As Integer
         Return CInt(New DataEngine().Filter("vBdgCISilicieAsiento", New GuidFilterItem("IDAsiento", id)).Rows(0)("EstadoEnvio"))
     End Function
 
