@@ -135,6 +135,11 @@ namespace Cyrinex.Expertis.Engine
 			// instances.
 			this.UnionOperator = unionOperator;
 		}
+
+		/// <summary>A filter (And) holding the given item.</summary>
+		public Filter(IFilter filterItem) : this(FilterUnionOperator.And) {
+			Add(filterItem);
+		}
 		/// <summary>
 		/// Agrega un nuevo ítem a la colección.
 		/// </summary>

@@ -2500,6 +2500,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         ' The rental screen's (003) finished work order (Fresado: its material read-only), and a finished one.
         Fresado = otTerminado
         otEstadoTerminado = otTerminado
+        ' The vineyards' works query's (005) finished work.
+        Terminado = otTerminado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

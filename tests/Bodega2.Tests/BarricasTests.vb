@@ -26,4 +26,38 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    <Test()> Public Sub OrigenesDeBarricaMuestraLosOrigenesYGuardaUno()
+        Try
+            Dim r As DataRow = GuardarFila("BDGORIGENBARRICA", "IDOrigen", "B005TON",
+                New Dictionary(Of String, Object) From {{"IDOrigen", "B005SEG"}, {"DescOrigen", "Tonelería Seguin"}}, New BdgOrigenBarrica)
+            Assert.AreEqual("Tonelería Seguin", r("DescOrigen"))
+        Finally
+            Borrar(New BdgOrigenBarrica, "B005SEG")
+        End Try
+    End Sub
+
+    ''' <summary>An origin's code is typed only in the new-record row; a saved origin's code stays, its name can change.</summary>
+    <Test()> Public Sub ElCodigoDeUnOrigenSoloSeEscribeAlCrearlo()
+        Dim form As GridMnto = DirectCast(Pantallas.Abrir("BDGORIGENBARRICA"), GridMnto)
+        Try
+            Dim grid As Janus.Windows.GridEX.GridEX = form.Grid
+            Dim abre As Func(Of Integer, String, Boolean) =
+                Function(fila As Integer, clave As String)
+                    grid.Row = fila
+                    grid.CurrentColumn = grid.RootTable.Columns(clave)
+                    grid.EditMode = Janus.Windows.GridEX.EditMode.EditOn
+                    Application.DoEvents()
+                    Dim abierto As Boolean = grid.EditTextBox IsNot Nothing
+                    grid.EditMode = Janus.Windows.GridEX.EditMode.EditOff
+                    Return abierto
+                End Function
+            Dim sembrada As Integer = Pantallas.Fila(grid, "IDOrigen", "B005TON")
+            Assert.IsFalse(abre(sembrada, "IDOrigen"))
+            Assert.IsTrue(abre(sembrada, "DescOrigen"))
+            Assert.IsTrue(abre(-1, "IDOrigen"))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class

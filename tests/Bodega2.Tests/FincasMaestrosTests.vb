@@ -21,6 +21,18 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>The vineyards' irrigation types, the entity whose declaration codes the field notebook offers.</summary>
+    <Test()> Public Sub RiegosMuestraLosRiegosYGuardaUno()
+        Dim bo As BusinessHelper = BusinessHelper.CreateBusinessObject("BdgRiego")
+        Try
+            Dim r As DataRow = GuardarFila("BDGRIEGO", "IDRiego", "GOT",
+                New Dictionary(Of String, Object) From {{"IDRiego", "B005ASP"}, {"DescRiego", "Aspersión"}}, bo)
+            Assert.AreEqual("Aspersión", r("DescRiego"))
+        Finally
+            Borrar(bo, "B005ASP")
+        End Try
+    End Sub
+
     ''' <summary>A saved zone keeps its key; a new zone without one is not added.</summary>
     <Test()> Public Sub UnaZonaGuardadaNoCambiaSuClaveYSinClaveNoSeAnade()
         Dim form As GridMnto = DirectCast(Pantallas.Abrir("BDGZONASFINCA"), GridMnto)

@@ -29,4 +29,25 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>The vineyard project's works show, terminated ones left out; "Terminar Trabajos" terminates the work ticked.</summary>
+    <Test()> Public Sub TrabajosDeFincasTerminaElTrabajoMarcado()
+        Dim bo As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraTrabajo")
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("BDGCITRABAJOSFINCAS"), CIMnto)
+        Try
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            CollectionAssert.AreEquivalent(New String() {"PODA", "VEND"}, Pantallas.Columna(form.Grid, "CodTrabajo"))
+            Assert.AreEqual("F005-2", form.Grid.GetRow(Pantallas.Fila(form.Grid, "CodTrabajo", "PODA")).Cells("CFinca").Value)
+
+            Pantallas.Marcar(form, "CodTrabajo", "PODA")
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Terminar Trabajos", Function(f As Form, texto As String) DialogResult.OK)
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumotEstado.otTerminado), CInt(bo.SelOnPrimaryKey(90050021).Rows(0)("Estado")), String.Join(" | ", textos))
+            CollectionAssert.AreEquivalent(New String() {"VEND"}, Pantallas.Columna(form.Grid, "CodTrabajo"))
+        Finally
+            Pantallas.Cerrar()
+            Dim dt As DataTable = bo.SelOnPrimaryKey(90050021)
+            dt.Rows(0)("Estado") = Cyrinex.Expertis.Business.BusinessEnum.enumotEstado.otComenzado
+            bo.Update(dt)
+        End Try
+    End Sub
+
 End Class

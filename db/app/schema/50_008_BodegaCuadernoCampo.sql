@@ -41,9 +41,12 @@ CREATE TABLE IF NOT EXISTS "tbBdgMaestroAireLibre" (
     "UsuarioAudi" varchar(50)
 );
 
-CREATE TABLE IF NOT EXISTS "tbBdgMaestroRiego" (
-    "ClaveDeclaracion" varchar(25) NOT NULL PRIMARY KEY,
+-- The vineyards' irrigation types (005's BdgRiego grid, a vineyard's IDRiego); the notebook's crop
+-- parcels take their declaration code.
+CREATE TABLE IF NOT EXISTS "tbBdgRiego" (
+    "IDRiego" varchar(10) NOT NULL PRIMARY KEY,
     "DescRiego" varchar(300),
+    "ClaveDeclaracion" varchar(25),
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50)

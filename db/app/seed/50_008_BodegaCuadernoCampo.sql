@@ -2,7 +2,7 @@
 -- zone, a work on it with labour and a treatment reported, the notebooks' counter and notebook CC008-1.
 INSERT INTO tbbdgmaestrogestionplagas (clavedeclaracion, descgestionplagas) VALUES ('GIP', 'Gestión integrada de plagas'), ('ECO', 'Producción ecológica') ON CONFLICT DO NOTHING;
 INSERT INTO tbbdgmaestroairelibre (clavedeclaracion, descairelibre) VALUES ('AL', 'Aire libre'), ('PR', 'Protegido') ON CONFLICT DO NOTHING;
-INSERT INTO tbbdgmaestroriego (clavedeclaracion, descriego) VALUES ('SEC', 'Secano'), ('GOT', 'Goteo') ON CONFLICT DO NOTHING;
+INSERT INTO tbbdgriego (idriego, descriego, clavedeclaracion) VALUES ('SEC', 'Secano', 'SEC'), ('GOT', 'Goteo', 'GOT') ON CONFLICT DO NOTHING;
 INSERT INTO tbbdgmaestrousosigpac (idusosigpac, descusosigpac) VALUES ('VI', 'Viñedo') ON CONFLICT DO NOTHING;
 INSERT INTO tbbdgmaestroproblematicafitosanitaria (idproblematicafitosanitaria, descproblematicafitosanitaria) VALUES ('MILDIU', 'Mildiu'), ('OIDIO', 'Oídio') ON CONFLICT DO NOTHING;
 INSERT INTO tbbdgmaestroeficacia (ideficacia, desceficacia) VALUES ('B', 'Buena'), ('R', 'Regular') ON CONFLICT DO NOTHING;

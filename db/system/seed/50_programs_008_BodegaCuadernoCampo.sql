@@ -2,7 +2,7 @@
 -- Cyrinex.Expertis.Business.BodegaCuadernoCampo) and its programs under Bodega > Cuaderno de Campo.
 SELECT standin.seed_entity('BdgGestionPlagas', 'tbBdgMaestroGestionPlagas', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgGestionPlagas', 'Expertis.Business.Bodega', 'DescGestionPlagas', '{ClaveDeclaracion}', '{DescGestionPlagas}');
 SELECT standin.seed_entity('BdgAireLibre', 'tbBdgMaestroAireLibre', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgAireLibre', 'Expertis.Business.Bodega', 'DescAireLibre', '{ClaveDeclaracion}', '{DescAireLibre}');
-SELECT standin.seed_entity('BdgRiego', 'tbBdgMaestroRiego', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgRiego', 'Expertis.Business.Bodega', 'DescRiego', '{ClaveDeclaracion}', '{DescRiego}');
+SELECT standin.seed_entity('BdgRiego', 'tbBdgRiego', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgRiego', 'Expertis.Business.Bodega', 'DescRiego', '{IDRiego}', '{DescRiego,ClaveDeclaracion}');
 SELECT standin.seed_entity('BdgUsoSigPac', 'tbBdgMaestroUsoSigPac', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgUsoSigPac', 'Expertis.Business.Bodega', 'DescUsoSigPac', '{IDUsoSigPac}', '{DescUsoSigPac}');
 SELECT standin.seed_entity('BdgProblematicaFitosanitaria', 'tbBdgMaestroProblematicaFitosanitaria', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgProblematicaFitosanitaria', 'Expertis.Business.Bodega', 'DescProblematicaFitosanitaria', '{IDProblematicaFitosanitaria}', '{DescProblematicaFitosanitaria}');
 SELECT standin.seed_entity('BdgEficacia', 'tbBdgMaestroEficacia', 'Cyrinex.Expertis.Business.BodegaCuadernoCampo.BdgEficacia', 'Expertis.Business.Bodega', 'DescEficacia', '{IDEficacia}', '{DescEficacia}');

@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Application.ERP.Bodega
 Namespace Global.Cyrinex.Lornezo.Application.ERP.Bodega
 Partial Class BdgRiego
-  Inherits Cyrinex.Lornezo.Engine.UI.GridMnto
+  Inherits Cyrinex.Expertis.Engine.UI.GridMnto
 
     Public Sub New()
         MyBase.New()
