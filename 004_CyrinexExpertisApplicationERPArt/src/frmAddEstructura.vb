@@ -42,10 +42,10 @@ Public Class frmAddEstructura
     Private Sub CmbAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbAceptar.Click
 
         If (Length(txtIDEstructura.Text) > 0 AndAlso Length(txtDescEstructura.Text) > 0) Then
-            ' Set before closing so that AbrirAddEstructura returns OK. Cancel comes from the
-            ' button's own DialogResult.
-            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            ' Set after saving (Mono closes a modal form as soon as it is set) so that
+            ' AbrirAddEstructura returns OK. Cancel comes from the button's own DialogResult.
             UpdateData(True)
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         Else
             ExpertisApp.GenerateMessage("El código y la descripción de la estructura son obligatorios.", _

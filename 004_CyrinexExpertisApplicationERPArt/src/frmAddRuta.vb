@@ -62,8 +62,8 @@ Public Class frmAddRuta
         End If
 
         If validacion = 1 Then
-            Me.DialogResult = DialogResult.OK
             Me.UpdateData(True)
+            Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
             ' Falta algún dato obligatorio

@@ -93,7 +93,7 @@ Partial Public Class BdgParteTrabajoAgrup
         If ExpertisApp.GenerateMessage("Se ha realizado la copia en el parte |. ¿Desea abrir su mantenimiento?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, result.NParteAgrupadoDestino) = Windows.Forms.DialogResult.Yes Then
             ' Navigation to the copy happens only if the user accepts. Otherwise the current
             ' report stays on screen.
-            Me.GotoRecord(DataProviderActions.DataAction, New GuidFilterItem("IDParteAgrupado", result.IDParteAgrupadoDestino), Nothing)
+            Me.GotoRecord(DataProviderActions.Navigate, New GuidFilterItem("IDParteAgrupado", result.IDParteAgrupadoDestino), Nothing)
         End If
     End Sub
 

@@ -2,7 +2,8 @@
 ' db/app/seed/53_004_CopiaRutaEstructura.sql: the screen opened from its menu item copies a
 ' structure of another item by dropping it on the item's structures, shows where a component is
 ' used, and replaces a component by its substitute in the structures of the parents marked; a
-' substitute a structure already holds is refused.
+' substitute a structure already holds is refused. A button of its route grid opens the operation's
+' trades (read-only on a route type's operations), and a new route saves.
 <TestFixture()> Public Class CopiaRutaEstructuraTests
 
     Private form As SimpleMnto
@@ -71,6 +72,7 @@
             Application.DoEvents()
 
             StringAssert.Contains("ya existe", Mensajes.Textos(0))
+            Assert.IsFalse(Mensajes.Textos.Any(Function(t) t.Contains("cerrar")), String.Join(" | ", Mensajes.Textos))
             Assert.AreEqual("Estructura copiada", New ArticuloEstructura().Filter(f).Select("IDComponente = ''")(0)("DescEstructura"))
             Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO"}, New Estructura().Filter(f, "IDComponente").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDComponente"))).ToArray())
         Finally
@@ -126,6 +128,89 @@
         Assert.IsFalse(CBool(res.Rows(0)("Sustituido")))
         StringAssert.Contains("ya contiene", CStr(res.Rows(0)("MensajeError")))
         Assert.AreEqual(New String() {"C4-PATA", "C4-TABLERO"}, Componentes(New Estructura(), "C4-MESA"))
+    End Sub
+
+    <Test()> Public Sub ElBotonOficiosDeLaRutaAbreSusOficiosYLosGuarda()
+        Try
+            form.NavigateToPrimaryKey(New Object() {"R004ART"})
+            Pestaña("Detalles")
+            Dim arbol As TreeView = Pantallas.Control(Of TreeView)(form, "tvwRutas")
+            arbol.SelectedNode = arbol.Nodes(0)
+            Application.DoEvents()
+            Dim mostrado As String = Nothing
+            Mensajes.Dialogos("frmRutaOficio") = Sub(d As Form)
+                                                     mostrado = Pantallas.Control(Of System.Windows.Forms.Control)(d, "lblIdOperacion").Text
+                                                     Dim data As DataTable = DirectCast(Pantallas.Control(Of Grid)(d, "jsRutaOficio").DataSource, DataTable)
+                                                     Dim dr As DataRow = data.NewRow()
+                                                     dr("IDRutaOp") = 400403 : dr("IDOficio") = "OPE"
+                                                     data.Rows.Add(dr)
+                                                     d.BeginInvoke(New MethodInvoker(AddressOf Pantallas.Control(Of System.Windows.Forms.Button)(d, "CmOK").PerformClick))
+                                                 End Sub
+            ClicEnBoton(Pantallas.Control(Of Grid)(form, "GridRutas"), "Oficios")
+
+            Assert.AreEqual("R004TRT", mostrado)
+            Assert.AreEqual(1, BusinessHelper.CreateBusinessObject("RutaOficio").Filter(New NumberFilterItem("IDRutaOp", 400403)).Select("IDOficio = 'OPE'").Length)
+        Finally
+            Mensajes.Dialogos.Clear()
+            Dim bo As BusinessHelper = BusinessHelper.CreateBusinessObject("RutaOficio")
+            Dim dt As DataTable = bo.Filter(New NumberFilterItem("IDRutaOp", 400403))
+            If dt.Rows.Count > 0 Then bo.Delete(dt)
+        End Try
+    End Sub
+
+    <Test()> Public Sub LasOperacionesDelTipoDeRutaSeVenYSusDialogosSonDeSoloLectura()
+        form.NavigateToPrimaryKey(New Object() {"C4-EJE"})
+        Pestaña("Detalles")
+        Dim arbol As TreeView = Pantallas.Control(Of TreeView)(form, "tvwRutas")
+        arbol.SelectedNode = arbol.Nodes(0)
+        Application.DoEvents()
+        Dim grid As Grid = Pantallas.Control(Of Grid)(form, "GridRutas")
+        Assert.AreEqual(New String() {"R004TOR", "R004TRT"}, Pantallas.Campo(grid, "IDOperacion").ToArray())
+        Dim permitido As Janus.Windows.GridEX.InheritableBoolean = Nothing
+        Mensajes.Dialogos("frmRutaOficio") = Sub(d As Form)
+                                                 permitido = Pantallas.Control(Of Grid)(d, "jsRutaOficio").AllowAddNew
+                                                 d.BeginInvoke(New MethodInvoker(AddressOf Pantallas.Control(Of System.Windows.Forms.Button)(d, "CmbCancel").PerformClick))
+                                             End Sub
+        Try
+            ClicEnBoton(grid, "Oficios")
+        Finally
+            Mensajes.Dialogos.Clear()
+        End Try
+        Assert.AreEqual(Janus.Windows.GridEX.InheritableBoolean.False, permitido)
+    End Sub
+
+    <Test()> Public Sub NuevaRutaLaGuardaSinPreguntarSiCerrar()
+        Try
+            form.NavigateToPrimaryKey(New Object() {"C4-MESA2"})
+            Mensajes.Dialogos("frmAddRuta") = Sub(d As Form)
+                                                  Dialogos.Escribir(d, "txtIDRuta", "R1")
+                                                  Dialogos.Escribir(d, "txtDescRuta", "Ruta nueva")
+                                                  d.BeginInvoke(New MethodInvoker(AddressOf Pantallas.Control(Of System.Windows.Forms.Button)(d, "CmbAceptar").PerformClick))
+                                              End Sub
+            DirectCast(form.GetType().GetProperty("mnuAddRuta", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form, Nothing), Janus.Windows.UI.CommandBars.UICommand).PerformClick()
+            Application.DoEvents()
+
+            Assert.AreEqual(0, Mensajes.Textos.Count, String.Join(" | ", Mensajes.Textos))
+            StringAssert.StartsWith("R1 -> Ruta nueva", Pantallas.Control(Of TreeView)(form, "tvwRutas").Nodes(0).Text)
+        Finally
+            Mensajes.Dialogos.Clear()
+            Dim bo As New ArticuloRuta
+            Dim dt As DataTable = bo.Filter(New StringFilterItem("IDArticulo", "C4-MESA2"))
+            If dt.Rows.Count > 0 Then bo.Delete(dt)
+        End Try
+    End Sub
+
+    ''' <summary>A click on the button cell of the column in the grid's first row, the pointer on it.</summary>
+    Private Shared Sub ClicEnBoton(ByVal grid As Grid, ByVal columna As String)
+        grid.Row = 0
+        grid.CurrentColumn = grid.RootTable.Columns(columna)
+        Application.DoEvents()
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim dgv As DataGridView = DirectCast(GetType(GridEX).GetField("dgv", flags).GetValue(grid), DataGridView)
+        Dim celda As Drawing.Rectangle = dgv.GetCellDisplayRectangle(dgv.CurrentCell.ColumnIndex, dgv.CurrentCell.RowIndex, False)
+        Cursor.Position = dgv.PointToScreen(New Drawing.Point(celda.X + celda.Width \ 2, celda.Y + celda.Height \ 2))
+        GetType(Control).GetMethod("OnClick", flags).Invoke(dgv, New Object() {EventArgs.Empty})
+        Application.DoEvents()
     End Sub
 
     Private Sub Pestaña(ByVal clave As String)

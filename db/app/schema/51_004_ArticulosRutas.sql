@@ -38,7 +38,7 @@ CREATE OR REPLACE VIEW "vFrmArticuloRuta" AS
 SELECT r."IDRutaOp", r."IDArticulo", r."IDRuta", r."IDTipoRuta", r."Secuencia", r."TipoOperacion", r."IDOperacion",
        r."DescOperacion", r."Critica", r."IDCentro", c."DescCentro", r."FactorHombre", r."FactorProduccion",
        r."TiempoPrep", r."UdTiempoPrep", r."TiempoEjecUnit", r."UdTiempoEjec", r."CantidadTiempo", r."UdTiempo",
-       r."IDUdProduccion", r."Ciclo", r."ControlProduccion", r."IDCContable"
+       r."IDUdProduccion", r."Ciclo", r."ControlProduccion", r."IDCContable", r."IdDocumentoEspecificacion" AS "IDDocumentoEspecificacion"
   FROM "tbRuta" r
   LEFT JOIN "tbMaestroCentro" c ON c."IDCentro" = r."IDCentro";
 

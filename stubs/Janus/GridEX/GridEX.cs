@@ -264,8 +264,8 @@ namespace Janus.Windows.GridEX
                 else
                 {
                     bs.DataMember = "";
-                    // Mono's BindingSource puts its own (empty) filter on a DataView it binds; the view keeps its own, as in .NET
-                    var view = dataSource as System.Data.DataView; string viewFilter = view?.RowFilter;
+                    // Mono's BindingSource puts its own (empty) filter on a DataView it binds (a table's default one too); the view keeps its own, as in .NET
+                    var view = dataSource as System.Data.DataView ?? (dataSource as System.Data.DataTable)?.DefaultView; string viewFilter = view?.RowFilter;
                     bs.DataSource = ItemList.Wrap(dataSource);
                     if (!string.IsNullOrEmpty(this.dataMember)) { try { bs.DataMember = this.dataMember; } catch (ArgumentException) { } }
                     if (view != null && view.RowFilter != viewFilter) view.RowFilter = viewFilter;
