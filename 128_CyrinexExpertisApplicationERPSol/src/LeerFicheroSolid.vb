@@ -111,6 +111,7 @@ Public Class ExportarFicheroSolid
     End Sub
 End Class
 
+#If OBRAS Then
 Public Class IncorporarEnObra
     Implements IAction
 
@@ -131,3 +132,4 @@ Public Class IncorporarEnObra
         End If
     End Sub
 End Class
+#End If

@@ -111,4 +111,38 @@
         Next
     End Sub
 
+    ' The data of a declaration (MNTOFICHDECLADAT, opened as the declarations' screen opens it on a
+    ' declaration, with its data row made first): a stored amount shows in its field, and one
+    ' changed is saved. Its rates are a declaration's (a quota's base is worked out from
+    ' them when the quota is left). The screen's boxes bound to no field stay empty in the Janus
+    ' stand-in, where Janus shows a zero: the test gives them that zero, which the save scales
+    ' (FormatNumbers reads every box's text as a number).
+    <Test()> Public Sub LosDatosDeLaDeclaracionSeMuestranYSeGuardan()
+        Dim datos As New DataFichDeclaDatos(260001, "TXT01", 2024, 1, #1/1/2024#, #12/31/2024#, enumFichPeriodoDeclaracion.Anual)
+        ExpertisApp.ExecuteTask(Of DataFichDeclaDatos)(AddressOf FicherosModeloDeclaracionDatos.CheckExistsData, datos)
+        Dim bo As New FicherosModeloDeclaracionDatos
+        Try
+            Dim dt As DataTable = bo.Filter(New NumberFilterItem("ID", 260001))
+            dt.Rows(0)("Deducible_AIBI") = 12345
+            For Each tipo As String In {"IG", "RG", "RE", "AI"}
+                dt.Rows(0)("Devengado_" & tipo & "TipoNOR") = 21 : dt.Rows(0)("Devengado_" & tipo & "TipoRED") = 10 : dt.Rows(0)("Devengado_" & tipo & "TipoSRED") = 4
+            Next
+            bo.Update(dt)
+            Dim form As Form = Nothing
+            Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOFICHDECLADAT", New FilterItem("ID", FilterOperator.Equal, 260001),
+                                      New Cyrinex.Expertis.Application.ERP.GeneracionFicheros.DataFrmDeclaDatos("Datos Fichero: TXT01", datos, False)))
+            Assert.AreEqual(12345, CDbl(Pantallas.Control(Of NumericTextBox)(form, "NumericTextBox23").Text))
+            For Each nombre As String In {"NtbTerritComun", "NumericTextBox3", "NumericTextBox4", "NumericTextBox5", "NumericTextBox6", "NumericTextBox7", "NumericTextBox8",
+                                          "NumericTextBox9", "NumericTextBox12", "NumericTextBox13", "NumericTextBox14", "NumericTextBox22", "NumericTextBox28", "NumericTextBox29",
+                                          "NumericTextBox35", "NumericTextBox36", "NumericTextBox37", "NumericTextBox38", "NumericTextBox39", "NumericTextBox40", "ntxtCuoCompPerAntAlava"}
+                Pantallas.Control(Of NumericTextBox)(form, nombre).Text = "0"
+            Next
+            DirectCast(form, SimpleMnto).CurrentRow("Deducible_AICuota") = 25.5
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "OK"))
+            Assert.AreEqual(25.5, CDbl(bo.Filter(New NumberFilterItem("ID", 260001)).Rows(0)("Deducible_AICuota")))
+        Finally
+            bo.Delete(bo.Filter(New NumberFilterItem("ID", 260001)))
+        End Try
+    End Sub
+
 End Class
