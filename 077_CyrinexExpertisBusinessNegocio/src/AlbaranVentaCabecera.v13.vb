@@ -43,7 +43,8 @@ Partial Public Class AlbaranVentaCabecera
     ''' <summary>
     ''' Takes the quantities of sales note lines out of their warehouses (ProcesoStocks.Salida: the
     ''' history and the warehouse's stock): a line in its internal quantity (QServida when it has
-    ''' none) at its net unit price, once per lot when it was served in lots (tbAlbaranVentaLote); all
+    ''' none) at its net unit price, once per lot when it was served in lots (tbAlbaranVentaLote), the
+    ''' serial number it holds in Lote when its article has serial numbers (a line per serial); all
     ''' the lines of a note under one movement number, dated as the note. A line whose movements went
     ''' through becomes updated (avlActualizado); one of an article that keeps no stock, without stock
     ''' management (avlSinGestion); kit and phantom lines move no stock. Each line is updated in its own
@@ -84,6 +85,10 @@ Partial Public Class AlbaranVentaCabecera
             Else
                 Dim s As StockData = NuevoStockData(drLin, drCab, cantidad, precio)
                 If dtLineas.Columns.Contains("QInterna2") Then s.Cantidad2 = Nz(drLin("QInterna2"), 0)
+                If Length(drLin("Lote")) > 0 AndAlso Nz(New Articulo().SelOnPrimaryKey(drLin("IDArticulo")).Rows(0)("NSerieObligatorio"), False) Then
+                    s.NSerie = drLin("Lote")
+                    s.EstadoNSerie = drLin("IDEstadoActivo") & String.Empty
+                End If
                 datos.Add(s)
             End If
 

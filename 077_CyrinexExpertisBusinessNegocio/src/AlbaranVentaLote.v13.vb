@@ -2,6 +2,22 @@ Option Compare Text
 
 Partial Public Class AlbaranVentaLote
 
+    Protected Overrides Sub RegisterAddnewTasks(ByVal addnewProcess As BusinessProcesses.Process)
+        MyBase.RegisterAddnewTasks(addnewProcess)
+        addnewProcess.AddTask(Of DataRow)(AddressOf AsignarIdentificador)
+    End Sub
+
+    Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As BusinessProcesses.Process)
+        MyBase.RegisterUpdateTasks(updateProcess)
+        updateProcess.AddTask(Of DataRow)(AddressOf AsignarIdentificador)
+    End Sub
+
+    ''' <summary>A new lot row of a line (002's lot dialog) takes its key (IDLineaLote) from the counter.</summary>
+    <Task()> Public Shared Sub AsignarIdentificador(ByVal data As DataRow, ByVal services As ServiceProvider)
+        If data.RowState = DataRowState.Deleted Then Exit Sub
+        If Length(data("IDLineaLote")) = 0 Then data("IDLineaLote") = AdminData.GetAutoNumeric()
+    End Sub
+
     ''' <summary>The lots a sales note line is served from, as the lot dialog gives them (001's line screen).</summary>
     <Serializable()> Public Class DataInsertLoteLin
         Public Lotes() As StockData

@@ -27,8 +27,11 @@ Partial Public Class ProcesoStocks
 
     ''' <summary>
     ''' Takes a quantity of an article out of a warehouse: the stock history gets the movement (its
-    ''' quantity below 0, under the movement number, with its prices, date, kind and document) and
-    ''' the warehouse's physical stock goes down. An article whose type keeps no stock moves nothing
+    ''' quantity below 0, under the movement number, with its prices, date, kind, document, lot and
+    ''' location; a serial number as its lot) and the warehouse's physical stock and the stock the
+    ''' lot holds at its location go down; a serial number leaves (its unit no longer available, a
+    ''' negative quantity bringing it back) with the state the movement gives it. An article whose
+    ''' type keeps no stock moves nothing
     ''' (Info); an article not in the warehouse is an error (Erroneo, with the reason).
     ''' </summary>
     <Task()> Public Shared Function Salida(ByVal data As DataNumeroMovimientoSinc, ByVal services As ServiceProvider) As StockUpdateData
@@ -52,6 +55,27 @@ Partial Public Class ProcesoStocks
         End If
 
         MoverStockAlmacen(s.Articulo, s.Almacen, -s.Cantidad)
+        If Length(s.Lote) > 0 Then
+            Dim f As New Filter
+            f.Add(New StringFilterItem("IDArticulo", s.Articulo))
+            f.Add(New StringFilterItem("IDAlmacen", s.Almacen))
+            f.Add(New StringFilterItem("Lote", s.Lote))
+            f.Add(New StringFilterItem("Ubicacion", s.Ubicacion & String.Empty))
+            Dim dtLote As DataTable = New ArticuloAlmacenLote().Filter(f)
+            For Each drLote As DataRow In dtLote.Rows
+                drLote("StockFisico") = Nz(drLote("StockFisico"), 0) - s.Cantidad
+                drLote("StockFisico2") = Nz(drLote("StockFisico2"), 0) - s.Cantidad2
+            Next
+            BusinessHelper.UpdateTable(dtLote)
+        End If
+        If Length(s.NSerie) > 0 Then
+            Dim dtSerie As DataTable = New ArticuloNSerie().SelOnPrimaryKey(s.Articulo, s.NSerie)
+            If dtSerie.Rows.Count > 0 Then
+                dtSerie.Rows(0)("Disponible") = s.Cantidad < 0
+                If Length(s.EstadoNSerie) > 0 Then dtSerie.Rows(0)("IDEstadoActivo") = s.EstadoNSerie
+                BusinessHelper.UpdateTable(dtSerie)
+            End If
+        End If
         Dim dtMov As DataTable = New HistoricoMovimiento().AddNew
         Dim drMov As DataRow = dtMov.NewRow
         drMov("IDLineaMovimiento") = AdminData.GetAutoNumeric
@@ -64,6 +88,8 @@ Partial Public Class ProcesoStocks
         drMov("PrecioA") = s.PrecioA
         drMov("PrecioB") = s.PrecioB
         drMov("Documento") = s.Documento
+        If Length(s.Lote & s.NSerie) > 0 Then drMov("Lote") = s.Lote & s.NSerie
+        If Length(s.Ubicacion) > 0 Then drMov("Ubicacion") = s.Ubicacion
         dtMov.Rows.Add(drMov)
         BusinessHelper.UpdateTable(dtMov)
 
