@@ -117,7 +117,16 @@ Partial Public Class CIBdgSilicieAsiento
                 ' Every entry is sent as an Alta operation. The test flag passes through
                 ' unchanged, so live and test sends differ only in this argument.
                 Dim objData As New DataAsientoEnvio(aryAsientos.ToArray, SilicieTipoOperacion.Alta, blnModoTest)
-                logProceso = ImpuestosAlcohol.SuministroAsientoContable(objData)
+                Select Case CInt(Me.advIDModelo.SelectedRow()("IDClasificacionModelo"))
+                    Case BodegaModelos.enumBdgClasificacionModelo.Alcohol
+                        logProceso = ImpuestosAlcohol.SuministroAsientoContable(objData)
+                    Case BodegaModelos.enumBdgClasificacionModelo.Almacenes
+                        logProceso = ImpuestosAlmacenes.SuministroAsientoContable(objData)
+                    Case BodegaModelos.enumBdgClasificacionModelo.Hidrocarburos
+                        logProceso = ImpuestosHidrocarburos.SuministroAsientoContable(objData)
+                    Case BodegaModelos.enumBdgClasificacionModelo.Tabaco
+                        logProceso = ImpuestosTabaco.SuministroAsientoContable(objData)
+                End Select
                 ' Uncheck and re-query only after a send that did not throw, so the grid shows
                 ' the new states and the sent rows cannot be resent by accident.
                 Me.UncheckAll.InvokeOnClick()

@@ -66,25 +66,41 @@ Imports Cyrinex.Expertis.Engine.UI
         End Try
     End Sub
 
-    ' The consignee's report of receipt of an internal e-DA (IE118), as the receipt dialog of the
-    ' screen sends it (025 ServiciosEMCS, the user's certificate): the agency closes the movement
-    ' and the document keeps the receipt and its electronic certificate.
-    <Test()> Public Sub ElCertificadoDeRecepcionDeUnDAAInternoLoCierra()
+    ' The consignee's report of receipt of an internal e-DA (IE118) given from the screen's action
+    ' Certificar Recepción: its dialog offers the internal result list, the result chosen there is
+    ' sent with the user's certificate, the agency closes the movement and the document keeps the
+    ' receipt and its electronic certificate.
+    <Test()> Public Sub ElCertificadoDeRecepcionDeUnDAAInternoDadoEnSuDialogoLoCierra()
         If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
         Dim id As Guid = Agencia.NuevoDAA("DAAI025-T2", "e7100000-0000-0000-0000-000000000002")
-        Dim servicios As New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS
-        Dim log As Cyrinex.Expertis.Business.General.LogProcess = servicios.EnvioDAAInterno(id, "DAAI025-T2")
+        Dim log As Cyrinex.Expertis.Business.General.LogProcess = New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS().EnvioDAAInterno(id, "DAAI025-T2")
         Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
         Dim cab As New BdgDAACabecera
         Dim arc As String = cab.SelOnPrimaryKey(id).Rows(0)("AadReferenceCode") & String.Empty
-        Dim lineas As DataTable = New BdgDAALinea().Filter(New FilterItem("IDDaa", id))
-        lineas.Columns.Add("IndicadorExcesoDefecto", GetType(Integer))
-        log = servicios.EnvioCertificadoRecepcionMercanciasInterno(New DataCertificadoRecepcionMercancias(id, New Date(2026, 12, 4), "1", "Conforme", String.Empty, lineas))
-        Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
-        Assert.AreEqual(AeatEmcs.EstadoDocumento.Recibido, mAgencia.Servidor.Documentos(arc).Estado)
-        Dim dr As DataRow = cab.SelOnPrimaryKey(id).Rows(0)
-        Assert.AreEqual("1", dr("ResultadoRecepcion"))
-        Assert.AreEqual("CSVR" & arc, dr("CertificadoElectronicoRc"))
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {id}))
+            Dim elegido As Integer = -1
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Certificar Recepción",
+                Function(f, t)
+                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.EMCS.frmEnvioCertificadoRecepcion Then
+                        Dim resultado As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cmbResultadoRecepcion")
+                        resultado.Value = "1"
+                        elegido = resultado.SelectedIndex
+                        Pantallas.Control(Of System.Windows.Forms.Button)(f, "cmdAceptar").PerformClick()
+                        Return f.DialogResult
+                    End If
+                    Return System.Windows.Forms.DialogResult.OK
+                End Function)
+            Assert.GreaterOrEqual(elegido, 0, "El resultado 1 se elige de la lista del diálogo: " & String.Join(" | ", textos))
+            Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+            Assert.AreEqual(AeatEmcs.EstadoDocumento.Recibido, mAgencia.Servidor.Documentos(arc).Estado)
+            Dim dr As DataRow = cab.SelOnPrimaryKey(id).Rows(0)
+            Assert.AreEqual("1", dr("ResultadoRecepcion"))
+            Assert.AreEqual("CSVR" & arc, dr("CertificadoElectronicoRc"))
+        Finally
+            ShellSession.CloseForms()
+        End Try
     End Sub
 
     <Test()> Public Sub BdgMntoDAASMuestraElDAAConSusLineasYGuardaUnCambio()

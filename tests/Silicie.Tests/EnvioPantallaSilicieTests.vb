@@ -91,7 +91,7 @@ Imports System.Security.Cryptography.X509Certificates
         End Try
     End Sub
 
-    ''' <summary>The query of entries at the agency (BDGSILCONSASI), run on its establishment and the alcohol model, lists an entry the ledger declared.</summary>
+    ''' <summary>The query of entries at the agency (BDGSILCONSASI), run on its establishment and the ledger's model, lists an entry the ledger declared.</summary>
     <Test()> Public Sub ConsultaDeAsientosDevuelveElAsientoDeclarado()
         Dim id As Guid = SilicieTests.NuevoAsiento("A01", 30)
         Dim referencia As String = CStr(SilicieTests.Asiento(id)("NumRefInterno"))
@@ -99,8 +99,8 @@ Imports System.Security.Cryptography.X509Certificates
             Assert.AreEqual(0, Ejecutar(Libro(), referencia, "Declarar Asientos en Hacienda").Count)
             Pantallas.Cerrar()
             Dim form As Form = Pantallas.Abrir("BDGSILCONSASI")
-            ' The ledger declares to the alcohol ledger (IESA1V1): its model is chosen.
-            Pantallas.Control(Of AdvSearch)(form, "advIDModelo").Value = "S066ALC"
+            ' The ledger declares its warehouse model's entries to the warehouses' ledger (IESM1V1).
+            Pantallas.Control(Of AdvSearch)(form, "advIDModelo").Value = "S066ALM"
             Dim textos As List(Of String) = Pantallas.Responder(Sub() DirectCast(form, CIMntoBase).Execute())
             Assert.AreEqual(1, textos.Count, "Sólo el registro de la consulta: " & String.Join(" | ", textos))
             Dim numeros As List(Of String) = (From g In {"grdAlcohol", "grdAlmacen", "grdHidrocarburo", "grdTabaco"}

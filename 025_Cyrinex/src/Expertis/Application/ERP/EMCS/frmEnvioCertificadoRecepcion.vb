@@ -128,7 +128,7 @@ Public Class frmEnvioCertificadoRecepcion
 
     Protected Overridable Sub LoadCodigosEMCS()
         Select Case TipoEnvioDaa
-            Case BdgDAACabecera.enumTipoEnvioDAA.Simplificado
+            Case BdgDAACabecera.enumTipoEnvioDAA.Simplificado, BdgDAACabecera.enumTipoEnvioDAA.EMCSInterno
                 Dim fTipos As New Filter(FilterUnionOperator.Or)
 
                 fTipos.Add(New FilterItem("TipoCodigo", 16))
@@ -173,7 +173,7 @@ Public Class frmEnvioCertificadoRecepcion
                     CType(Me.GridLineasMercancia.Columns("RazonInsatisfaccion").DropDown, Janus.Windows.GridEX.GridEXDropDown).SetDataBinding(dtInconformidad, Nothing)
                 End If
 
-            Case BdgDAACabecera.enumTipoEnvioDAA.Administrativo
+            Case BdgDAACabecera.enumTipoEnvioDAA.Administrativo, BdgDAACabecera.enumTipoEnvioDAA.EMCSIntracomunitario
                 Dim fTipos As New Filter(FilterUnionOperator.Or)
 
                 fTipos.Add(New FilterItem("TipoCodigo", 116))
@@ -304,10 +304,10 @@ Public Class frmEnvioCertificadoRecepcion
 
     Protected Overridable Sub cmbResultadoRecepcion_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbResultadoRecepcion.ValueChanged
         Select Case Me.mTipoEnvioDaa
-            Case BdgDAACabecera.enumTipoEnvioDAA.Administrativo
+            Case BdgDAACabecera.enumTipoEnvioDAA.Administrativo, BdgDAACabecera.enumTipoEnvioDAA.EMCSIntracomunitario
                 Me.mblnLineasObligatorias = True
 
-            Case BdgDAACabecera.enumTipoEnvioDAA.Simplificado
+            Case BdgDAACabecera.enumTipoEnvioDAA.Simplificado, BdgDAACabecera.enumTipoEnvioDAA.EMCSInterno
                 ' Lines are required only for result values 2 or 4 in a simplified shipment, but
                 ' always in an administrative one. The flag keeps its default False until the
                 ' result first changes, so lines are not checked before that.
