@@ -2,7 +2,7 @@
 ''' The explicit numbers keep each state at 0, 1 or 2 even if members are reordered.
 ''' </summary>
 Public Enum BdgHistoricoPrecintasEnum
-  NoCreada = 0
-  Creada = 1
-  Presentada = 2
+  NoEstadoPrecintas = 0
+  EstadoPrecintasNoPresentadas = 1
+  EstadoPrecintasPresentadas = 2
 End Enum
