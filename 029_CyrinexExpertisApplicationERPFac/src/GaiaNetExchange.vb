@@ -30,10 +30,10 @@ Partial Public Class GaiaNetExchange
 
         ' The manifest always goes to the same fixed path, which is deleted first. Each call
         ' replaces the previous manifest, so it must be sent before the next one is prepared.
-        If Not System.IO.Directory.Exists("C:\Temp") Then System.IO.Directory.CreateDirectory("C:\Temp")
+        If Not System.IO.Directory.Exists(DirTempGAIA) Then System.IO.Directory.CreateDirectory(DirTempGAIA)
 
-        If System.IO.File.Exists("C:\Temp\SendDoc_Manifest.xml") Then System.IO.File.Delete("C:\Temp\SendDoc_Manifest.xml")
-        Dim StrManifest As String = "C:\Temp\SendDoc_Manifest.xml"
+        If System.IO.File.Exists(DirTempGAIA & "\SendDoc_Manifest.xml") Then System.IO.File.Delete(DirTempGAIA & "\SendDoc_Manifest.xml")
+        Dim StrManifest As String = DirTempGAIA & "\SendDoc_Manifest.xml"
         Dim doc As XmlDocument = New XmlDocument()
 
         Dim eGaiaNetExchange As System.Xml.XmlElement
@@ -157,7 +157,7 @@ Partial Public Class GaiaNetExchange
         ePDFMailChannelVariable.Attributes.Append(aKeyPDFMailChannelVariable)
 
         eResendDaysVariable = doc.CreateNode(XmlNodeType.Element, "", "variable", "")
-        eResendDaysVariable.InnerText = DataDoc.DtPreferences.Rows(0)("DiasReenvioAviso")
+        eResendDaysVariable.InnerText = DataDoc.DtPreferences.Rows(0)("DiasReenvioCorreo")
         aKeyResendDaysVariable = doc.CreateAttribute("key")
         aKeyResendDaysVariable.Value = "pdf_mail.resend_days"
         eResendDaysVariable.Attributes.Append(aKeyResendDaysVariable)
@@ -608,11 +608,11 @@ Partial Public Class GaiaNetExchange
     ''' both paths. Returns Nothing when Send throws, so callers must allow for Nothing.
     ''' </summary>
     Public Shared Function RegisterAutomaticBulkParty(ByVal DataDoc As GaiaDataDocumentInfo) As LorraVel.StringResponse
-        If Not System.IO.Directory.Exists("C:\Temp") Then System.IO.Directory.CreateDirectory("C:\Temp")
+        If Not System.IO.Directory.Exists(DirTempGAIA) Then System.IO.Directory.CreateDirectory(DirTempGAIA)
 
         ' This is a fixed path shared by all calls and deleted before each write.
-        If System.IO.File.Exists("C:\Temp\BULK_PARTIES.xml") Then System.IO.File.Delete("C:\Temp\BULK_PARTIES.xml")
-        Dim StrManifest As String = "C:\Temp\BULK_PARTIES.xml"
+        If System.IO.File.Exists(DirTempGAIA & "\BULK_PARTIES.xml") Then System.IO.File.Delete(DirTempGAIA & "\BULK_PARTIES.xml")
+        Dim StrManifest As String = DirTempGAIA & "\BULK_PARTIES.xml"
 
         'Crear Fichero xml 
         Dim doc As New XmlDocument
@@ -763,7 +763,7 @@ Partial Public Class GaiaNetExchange
     End Sub
 
     Private Function EnvioFacturaGAIA(ByVal ClsDI As LorraVel.ElvanorInterface2, ByVal DtDatosOrigen As DataTable, ByVal Cert As System.Security.Cryptography.X509Certificates.X509Certificate2, ByVal Formato As enumGAIAProtocol) As LogProcessGAIA
-        Dim StrOutDirWork As String = "C:\Temp\"
+        Dim StrOutDirWork As String = DirTempGAIA & "\"
         Dim FormatDateOut As String = "ddMMyyyy"
         Dim StrDateNameOut As String = Format(Today, FormatDateOut)
         ' The company CIF, taken from the first DatosEmpresa row, is the sender identifier for
@@ -784,7 +784,7 @@ Partial Public Class GaiaNetExchange
 
         ' One SignatureInfo is reused for every invoice. Both file properties are overwritten at
         ' the start of each iteration.
-        Dim SigInfo As New Lornezo.Business.General.SignatureInfo
+        Dim SigInfo As New Cyrinex.Expertis.Business.General.SignatureInfo
 
         For Each DrFactura As DataRow In DtDatosOrigen.Select
             'Si Existen Ficheros en Memoria Borrarlos
@@ -828,7 +828,7 @@ Partial Public Class GaiaNetExchange
 
                 Else
                     ' After a good signature only the signed .S.pdf is kept. On a failed send it
-                    ' stays in C:\Temp, and on success both files are removed.
+                    ' stays in the temp folder, and on success both files are removed.
                     System.IO.File.Delete(SigInfo.FicheroFirmarOrigen)
 
                     StrPDF = SigInfo.FicheroFirmarDestino
@@ -1296,7 +1296,7 @@ Partial Public Class GaiaNetExchange
     Public Shared Function GetGaiaPreferences() As DataTable
         Dim byF As New GAIAPreferencias
 
-        Dim dt As DataTable = byF.Filter(Nothing)
+        Dim dt As DataTable = byF.Filter()
 
         ' When no preferences are stored, a new row from AddNewForm is returned instead.
         ' PrepareSendDocumentManifest relies on that row existing.

@@ -63,12 +63,12 @@ Public Class clsDescargarQ43
 
                     Dim strRutaDirectorio As String = String.Empty
                     Dim strPathFicheros As String = String.Empty
-                    Dim dtbDirectorios As System.Data.DataTable = New Cyrinex.Expertis.Business.General.GAIADirectorios().Filter(Nothing, Nothing, Nothing)
+                    Dim dtbDirectorios As System.Data.DataTable = New Cyrinex.Expertis.Business.General.GAIADirectorios().Filter()
 
                     If Not (dtbDirectorios Is Nothing) AndAlso (dtbDirectorios.Rows.Count > 0) Then
                         ' Only the first directory row for Q43_Agrupados is used, and any further
                         ' matches are ignored.
-                        Dim rowsDir() As System.Data.DataRow = dtbDirectorios.Select("FormatoFichero = " & FormatoFichero.Q43_Agrupados)
+                        Dim rowsDir() As System.Data.DataRow = dtbDirectorios.Select("FormatoFichero = " & enumGAIAFormatoFichero.CSB43)
                         If rowsDir.Length > 0 Then
                             strRutaDirectorio = CStr(rowsDir(0).Item("RutaDirectorio"))
                         End If
