@@ -26,11 +26,6 @@ Partial Public Class MntoObraPresup
 
 #Region "Variables privadas"
 
-    ''' <summary>
-    ''' Default management centre for new lines, used only when the current header row has none.
-    ''' </summary>
-    Protected mstrIDCGestion As String
-    Protected mstrIDUDMedida As String
 
 #End Region
 

@@ -23,13 +23,6 @@ Imports Cyrinex.Expertis.Business.CRM.Producto
 Partial Public Class MntoObraPresup
     Inherits SimpleMnto
 
-    Protected ndMateriales As ProviderNeededData
-    Protected ndMOD As ProviderNeededData
-    Protected ndCentros As ProviderNeededData
-    Protected ndGastos As ProviderNeededData
-    Protected ndVarios As ProviderNeededData
-    Protected ndMediciones As ProviderNeededData
-    Protected mstrDescHora As String
 
 #Region " Funciones relacionadas con los grid de datos "
 

@@ -85,7 +85,11 @@ namespace Cyrinex.Expertis.Engine
         Normal = All,
         // The files' screens (034): a declaration read by its key (FillByPKey) and the model under
         // the filter it gives, after its layout was copied (GoAny).
-        FillByPKey = GoRecord, GoAny = All
+        FillByPKey = GoRecord, GoAny = All,
+        // The project budgets screen (042): the budget under the filter it gives (dpaSearchFirst), the data
+        // read again, and the first, previous, next, last or a given record (its Navigating).
+        dpaSearchFirst = All, dpaRefresh = Refresh, dpaMoveFirst = GoFirst, dpaMovePrevious = GoPrevious,
+        dpaMoveNext = GoNext, dpaMoveLast = GoLast, dpaMoveTo = GoRecord
 			}
 			#endregion
 }

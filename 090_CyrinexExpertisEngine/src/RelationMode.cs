@@ -37,6 +37,8 @@ namespace Cyrinex.Expertis.Engine
         // The promotion's gifts grid, joined through LinkFields to the article line above it and
         // requeried by hand when that line changes (Join).
         Join = ChildMode,
+        // The project budgets screen's (042) line grids, linked to the budget shown by IDPresup.
+        OneMasterToOneDetail = ChildMode,
         // The stock movements' unposting dialog (039 frmDescontabilizar), whose grid gets its table by code.
         And = NoRelation,
         // The attendance screen's summary grid (021 CIDedicacion), whose table the query fills by code.

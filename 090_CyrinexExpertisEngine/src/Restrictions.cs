@@ -35,7 +35,13 @@ namespace Cyrinex.Expertis.Engine
 		DenyReadAndInsertAndDelete = DenyRead | DenyInsert | DenyDelete, DenyUpdateAndDelete = DenyUpdate | DenyDelete,
 		DenyReadAndUpdateAndDelete = DenyRead | DenyUpdate | DenyDelete, DenyInsertAndUpdateAndDelete = DenyInsert | DenyUpdate | DenyDelete,
 		DenyAll = DenyRead | DenyInsert | DenyUpdate | DenyDelete,
-		ReadOnly = DenyInsert | DenyUpdate | DenyDelete
+		ReadOnly = DenyInsert | DenyUpdate | DenyDelete,
+		// The project budgets screen's (042) names for the combinations of the flags.
+		DenyInsertAndRead = DenyRead | DenyInsert, DenyUpdateAndRead = DenyRead | DenyUpdate,
+		DenyUpdateAndInsert = DenyInsert | DenyUpdate, DenyUpdateAndInsertAndRead = DenyRead | DenyInsert | DenyUpdate,
+		DenyDeleteAndRead = DenyRead | DenyDelete, DenyDeleteAndInsert = DenyInsert | DenyDelete,
+		DenyDeleteAndInsertAndRead = DenyRead | DenyInsert | DenyDelete, DenyDeleteAndUpdate = DenyUpdate | DenyDelete,
+		DenyDeleteAndUpdateAndRead = DenyRead | DenyUpdate | DenyDelete, DenyDeleteAndUpdateAndInsert = DenyInsert | DenyUpdate | DenyDelete
 		}
 		#endregion
 

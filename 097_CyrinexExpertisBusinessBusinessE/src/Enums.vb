@@ -946,6 +946,23 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Albarán = 7
         SinTraducir = 8
         ttTotalesTrabajo = 9
+        ' The project budgets screen's (042) names: a work line (plain, of the project, heading
+        ' "Partida"), a chapter (cost work, grouped budget work), a percentage or surcharge line
+        ' (increment, repeated work with its increment, "Mayorizacion"), a concept below its parent
+        ' (measurement, elemental work, adjustment, obsolete line).
+        enumTLTrabajo = tltTrabajo
+        TrabajoObra = tltTrabajo
+        Partida = tltTrabajo
+        TrabajoDeCoste = tltCapitulo
+        TrabPresupuestoConjunto = tltCapitulo
+        Mayorizacion = tltPorcentajeConcepto
+        IncrementoPorcentual = tltPorcentajeConcepto
+        LineaIncremento = tltPorcentajeConcepto
+        enumTLRepTrabajo = tltPorcentajeConcepto
+        Medicion = tltTrabajoConcepto
+        TrabajoElemental = tltTrabajoConcepto
+        AjusteTrabajo = tltTrabajoConcepto
+        Obsoleto = tltTrabajoConcepto
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2397,6 +2414,21 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         EstadoAceptado = opcAceptado
         ObraPresupCabeceraACEPTADO = opcAceptado
         EstadoRechazado = opcRechazado
+        ' The project budgets screen's (042) names for the two closed states, on which it locks the
+        ' budget, its grids and its actions: accepted (closed, confirmed, approved, done, validated,
+        ' final, invoiced) and rejected (cancelled, obsolete, provisional, sent).
+        Cerrado = opcAceptado
+        Aceptado = opcAceptado
+        Confirmado = opcAceptado
+        enumEstAprobado = opcAceptado
+        enumEstRealizado = opcAceptado
+        Validado = opcAceptado
+        Definitivo = opcAceptado
+        cteFacturado = opcAceptado
+        Cancelado = opcRechazado
+        Obsoleto = opcRechazado
+        Provisional = opcRechazado
+        cteEnviado = opcRechazado
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum

@@ -26,7 +26,7 @@ Imports Janus.Windows.UI.Dock
 Imports System.ComponentModel
 Imports Janus.Windows.UI.CommandBars
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.ObraPresup
+Namespace Global.Cyrinex.Expertis.Application.ERP.ObraPresup
 Partial Public Class MntoObraPresup
     Inherits Engine.UI.SimpleMnto
 
@@ -120,7 +120,7 @@ Partial Public Class MntoObraPresup
 
         ' An empty tree is always loaded; only an existing tree asks before being rebuilt.
         If TvwObraCompleta.Nodes.Count > 0 Then
-            If LornezoApp.GenerateMessage("¿Desea refrescar el árbol de la estructura completa del trabajo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
+            If ExpertisApp.GenerateMessage("¿Desea refrescar el árbol de la estructura completa del trabajo?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                 blnAnular = True
             End If
         End If
@@ -511,7 +511,7 @@ Partial Public Class MntoObraPresup
         ' The warning is shown here, so callers only need the returned flag.
         If dv.Count > 0 Then
             bolExiste = True
-            LornezoApp.GenerateMessage("Ya existe este incremento para este trabajo.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ExpertisApp.GenerateMessage("Ya existe este incremento para este trabajo.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
 
         Return bolExiste

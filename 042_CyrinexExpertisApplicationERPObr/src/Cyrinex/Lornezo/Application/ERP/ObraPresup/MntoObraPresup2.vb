@@ -13,34 +13,11 @@ Imports Cyrinex.Lornezo.Business.BusinessEnum
 
 #End Region
 
-Namespace Global.Cyrinex.Lornezo.Application.ERP.ObraPresup
+Namespace Global.Cyrinex.Expertis.Application.ERP.ObraPresup
     Partial Public Class MntoObraPresup
-        Inherits Cyrinex.Lornezo.Engine.UI.SimpleMnto
+        Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
 
 #Region " Declaraciones "
-
-        Protected dtTrabajos As DataTable
-        Protected drTrabajos As DataRow
-        Protected blnChecked As Boolean
-
-        Protected ndMOD As UI.ProviderNeededData
-        Protected ndCentros As UI.ProviderNeededData
-
-        Protected mstrIDHora As String
-        Protected mstrDescHora As String
-
-        Friend WithEvents cbxEstado As Engine.UI.ComboBox
-        Friend WithEvents TabTrabajos As Cyrinex.Lornezo.Engine.UI.Tab
-        Friend WithEvents pnlVerCentros As Cyrinex.Lornezo.Engine.UI.Panel
-        Friend WithEvents txtTotalMODVenta As Cyrinex.Lornezo.Engine.UI.NumericTextBox
-        Friend WithEvents txtTotalMOD As Cyrinex.Lornezo.Engine.UI.NumericTextBox
-        Friend WithEvents txtTotalCentrosVenta As Cyrinex.Lornezo.Engine.UI.NumericTextBox
-        Friend WithEvents txtTotalCentros As Cyrinex.Lornezo.Engine.UI.NumericTextBox
-        Friend WithEvents rbtPorNivelMod As Cyrinex.Lornezo.Engine.UI.RadioButton
-        Friend WithEvents rbtPorNivelCentros As Cyrinex.Lornezo.Engine.UI.RadioButton
-        Friend WithEvents rbtPorMultinivelCentros As Cyrinex.Lornezo.Engine.UI.RadioButton
-        Friend WithEvents GridCentros As Cyrinex.Lornezo.Engine.UI.Grid
-        Friend WithEvents GridMOD As Cyrinex.Lornezo.Engine.UI.Grid
 
 #End Region
 
@@ -89,7 +66,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ObraPresup
             If Me.GridMOD.RowCount > 0 Then
                 If Length(Me.GridMOD.Value("CodTrabajo")) = 0 Then
                     e.Cancel = True
-                    UI.LornezoApp.GenerateMessage("El Trabajo es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    UI.ExpertisApp.GenerateMessage("El Trabajo es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             End If
         End Sub
@@ -102,7 +79,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ObraPresup
 
             If Length(GridMOD.Value("CodTrabajo")) = 0 Then
                 e.Cancel = True
-                UI.LornezoApp.GenerateMessage("El Trabajo es un dato obligatorio.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Warning)
+                UI.ExpertisApp.GenerateMessage("El Trabajo es un dato obligatorio.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Warning)
             ElseIf GridMOD.Value("TipoIncremento") Then
                 e.Cancel = ValidaADDIncrementos(GridMOD)
             End If
@@ -289,7 +266,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ObraPresup
             If Me.GridCentros.RowCount > 0 Then
                 If Length(Me.GridCentros.Value("CodTrabajo")) = 0 Then
                     e.Cancel = True
-                    UI.LornezoApp.GenerateMessage("El Trabajo es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    UI.ExpertisApp.GenerateMessage("El Trabajo es un dato obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             End If
         End Sub
@@ -302,7 +279,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ObraPresup
 
             If Length(GridCentros.Value("CodTrabajo")) = 0 Then
                 e.Cancel = True
-                UI.LornezoApp.GenerateMessage("El Trabajo es un dato obligatorio.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Warning)
+                UI.ExpertisApp.GenerateMessage("El Trabajo es un dato obligatorio.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Warning)
             ElseIf GridCentros.Value("TipoIncremento") Then
                 e.Cancel = ValidaADDIncrementos(GridCentros)
             End If
