@@ -31,10 +31,10 @@ Partial Public Class MntoObras
             ' loading.
             docActaRecepcion.XmlResolver = Nothing
             docActaRecepcion.Load(frm.FileName)
-            Dim fich As DataFicheroSolid = CrearArticulosEstructurasXML(docActaRecepcion)
-            Dim d As New Articulo.DataCrearArticulos(fich.Articulos, fich.ArticuloEstructura, fich.Caracteristicas, _
+            Dim fich As Integracion.DataFicheroSolid = ExpertisApp.ExecuteTask(Of String, Integracion.DataFicheroSolid)(AddressOf Integracion.CrearArticulosEstructurasXML, docActaRecepcion.OuterXml)
+            Dim d As New Integracion.DataCrearArticulos(fich.Articulos, fich.ArticuloEstructura, fich.Caracteristicas, _
             fich.ArticuloCaracteristicaValor, fich.ArticuloDocumento)
-            Dim oLog As LogProcess = ExpertisApp.ExecuteTask(Of Articulo.DataCrearArticulos, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf Articulo.CrearArticulosEstructuras, d)
+            Dim oLog As LogProcess = ExpertisApp.ExecuteTask(Of Integracion.DataCrearArticulos, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf Integracion.CrearArticulosEstructuras, d)
             ' This message appears whether or not anything was created.
             ExpertisApp.GenerateMessage("Proceso Completado", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ' A project is generated only when the log reports created elements and the file names
@@ -42,7 +42,7 @@ Partial Public Class MntoObras
             If Not oLog Is Nothing AndAlso oLog.CreatedElements IsNot Nothing AndAlso oLog.CreatedElements.Length > 0 Then
                 mIDArticulo = fich.IDArticuloRaiz
                 If Length(mIDArticulo) = 0 Then Exit Sub
-                Dim nObra As Integer = ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf Articulo.GenerarObraArticulo, mIDArticulo)
+                Dim nObra As Integer = ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf Integracion.GenerarObraArticulo, mIDArticulo)
                 ' A result of 0 or less means no project was generated, so nothing is opened.
                 If nObra > 0 Then
                     ExpertisApp.OpenForm("MGEO", New NumberFilterItem("IDObra", nObra), Nothing, Nothing)

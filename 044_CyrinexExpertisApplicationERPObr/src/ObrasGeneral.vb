@@ -51,4 +51,34 @@ Module ObrasGeneral
         End If
     End Sub
 
+    ''' <summary>An asset's card (MACT).</summary>
+    Public Sub AbrirMantenimientoActivo(ByVal IDActivo As Object)
+        ExpertisApp.OpenForm("MACT", New StringFilterItem("IDActivo", CStr(IDActivo)))
+    End Sub
+
+    ''' <summary>
+    ''' The preventive work orders' generation (MNTOGENOT) for an asset of a project's work: the orders
+    ''' take the project, the work, its customer and whether they are billed.
+    ''' </summary>
+    Public Sub AbrirPlanificacionActivo(ByVal IDActivo As Object, ByVal IDObra As Object, ByVal IDTrabajo As Object, ByVal IDCliente As Object, ByVal Facturable As Object)
+        Dim hash As New Hashtable
+        hash("IDActivo") = IDActivo
+        hash("IDObra") = IDObra
+        hash("IDTrabajo") = IDTrabajo
+        hash("IDCliente") = IDCliente
+        hash("Facturable") = Facturable
+        If ExpertisApp.IsFormOpen("MNTOGENOT") Then ExpertisApp.CloseForm("MNTOGENOT")
+        ExpertisApp.OpenForm("MNTOGENOT", , hash)
+    End Sub
+
+    ''' <summary>The work orders (CICOMOT) of an asset for a project's work.</summary>
+    Public Sub AbrirResumenOT(ByVal IDActivo As Object, ByVal IDObra As Object, ByVal IDTrabajo As Object)
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDActivo", CStr(IDActivo)))
+        f.Add(New NumberFilterItem("IDObra", IDObra))
+        f.Add(New NumberFilterItem("IDTrabajo", IDTrabajo))
+        If ExpertisApp.IsFormOpen("CICOMOT") Then ExpertisApp.CloseForm("CICOMOT")
+        ExpertisApp.OpenForm("CICOMOT", f)
+    End Sub
+
 End Module
