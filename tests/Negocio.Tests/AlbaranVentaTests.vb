@@ -16,6 +16,8 @@
     End Sub
 
     <OneTimeTearDown()> Public Sub Cerrar()
+        ' The notes of other families' screens save without moving their stock, as seeded.
+        Parametro("ACTAUTALBV", "0")
         TestSession.Close()
     End Sub
 

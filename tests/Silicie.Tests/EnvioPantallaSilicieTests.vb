@@ -38,6 +38,12 @@ Imports System.Security.Cryptography.X509Certificates
         If mCarpeta IsNot Nothing AndAlso IO.Directory.Exists(mCarpeta) Then IO.Directory.Delete(mCarpeta, True)
     End Sub
 
+    ''' <summary>Every test sends with the run's certificate: where Mono doesn't validate it, it can't run.</summary>
+    <SetUp()> Public Sub ConCertificadoValido()
+        Dim sinConfianza As String = CertificadoPrueba.SinConfianza(mCertificado)
+        If sinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & sinConfianza)
+    End Sub
+
     ''' <summary>The ledger opened from its menu item and queried (its first query's NIF message answered, see README).</summary>
     Private Shared Function Libro() As CIMnto
         Dim form As CIMnto = Nothing
@@ -69,8 +75,6 @@ Imports System.Security.Cryptography.X509Certificates
     ''' ledger shows it presented; cancelled by its action, the agency keeps it cancelled.
     ''' </summary>
     <Test()> Public Sub LibroDeclaraYAnulaUnAsientoConElCertificadoDelUsuario()
-        Dim sinConfianza As String = CertificadoPrueba.SinConfianza(mCertificado)
-        If sinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & sinConfianza)
         Dim id As Guid = SilicieTests.NuevoAsiento("A01", 45)
         Dim referencia As String = CStr(SilicieTests.Asiento(id)("NumRefInterno"))
         Dim form As CIMnto = Libro()

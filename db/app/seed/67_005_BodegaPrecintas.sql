@@ -1,8 +1,8 @@
 -- 005 Bodega: the seals P005-PREC kept by lots in A005 at location E005-1 (lot PR26, series A, numbers 1051 to 2000 in stock),
 -- two returns to the Consejo (50 of PR26, 10 of PR25) and the history of two periods, 2025/4 filed
 -- and 2026/1 not yet.
-INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, gestionstockporlotes, nserieobligatorio, activo)
-VALUES ('P005-PREC', 'Precintas D.O. 0,75 l', true, false, true) ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, gestionstockporlotes, nserieobligatorio, activo, precioestandara)
+VALUES ('P005-PREC', 'Precintas D.O. 0,75 l', true, false, true, 0.02) ON CONFLICT DO NOTHING;
 INSERT INTO tbarticuloalmacen (idarticulo, idalmacen, predeterminado, stockfisico)
 VALUES ('P005-PREC', 'A005', true, 950) ON CONFLICT DO NOTHING;
 INSERT INTO tbarticuloalmacenlote (idarticulo, idalmacen, lote, ubicacion, stockfisico, serieprecinta, nprecintadesde, nprecintahasta)
