@@ -35,6 +35,7 @@ Partial Public Class Integracion
                 dr("DescTrabajo") = IIf(dtComponente.Rows.Count > 0, dtComponente.Rows(0)("DescArticulo"), drComponente("IDComponente"))
                 dr("IDArticulo") = drComponente("IDComponente")
                 dr("QPrev") = Nz(drComponente("Cantidad"), 1)
+                dr("Estado") = 0
                 If dtTrabajos Is Nothing Then dtTrabajos = dt Else dtTrabajos.ImportRow(dr)
             Next
             trabajo.Update(dtTrabajos)

@@ -111,7 +111,6 @@ Public Class ExportarFicheroSolid
     End Sub
 End Class
 
-#If OBRAS Then
 Public Class IncorporarEnObra
     Implements IAction
 
@@ -132,4 +131,3 @@ Public Class IncorporarEnObra
         End If
     End Sub
 End Class
-#End If

@@ -146,6 +146,33 @@
         Sql("DELETE FROM tbGAIADirectorios WHERE IDDirectorio = " & CInt(guardado.Rows(0)("IDDirectorio")))
     End Sub
 
+    ''' <summary>
+    ''' "Descargar Ficheros Q43" (clsDescargarQ43), the action of the CSB43 files' bulk reading
+    ''' (MLECCSB43): a bank statement the bank (B11111111) sends the company lands in the folder of the
+    ''' CSB43 format and is downloaded on the platform.
+    ''' </summary>
+    <Test()> Public Sub DescargarQ43_DejaElExtractoEnSuCarpeta()
+        Dim banco As New ElvanorInterface2
+        Assert.IsTrue(banco.login("B11111111", "prov").Successful)
+        banco.setThumbprint(Certificado.Thumbprint)
+        Dim extracto As String = Path.Combine(Carpeta, "extracto.q43")
+        File.WriteAllText(extracto, "1100810001123456789020120120201201" & vbCrLf)
+        Dim id As String = banco.Send(extracto, "B11111111", "A00000000", "Q43", " ").Text
+        Dim q43 As String = Directory.CreateDirectory(Path.Combine(Carpeta, "q43")).FullName
+        Sql("INSERT INTO tbGAIADirectorios (IDDirectorio, FormatoFichero, ModoFichero, RutaDirectorio) VALUES (29902, 3, 0, '" & q43 & "')")
+        Try
+            Dim form As FormBase = DirectCast(Pantallas.Abrir("MLECCSB43"), FormBase)
+            Dim accion As ActionInfo = form.FormActions.OfType(Of ActionInfo)().Single(Function(a) a.ClassName.EndsWith(".clsDescargarQ43"))
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() accion.Execute(form.EntityName, Guid.Empty, Nothing), Usuario(Nothing))
+            CollectionAssert.Contains(textos, "Ficheros Q43 descargados de la plataforma GAIA.")
+            Assert.AreEqual(File.ReadAllText(extracto), File.ReadAllText(Path.Combine(q43, id & ".q43")))
+            banco.login("A00000000", "gaia")
+            Assert.AreEqual("DOWNLOADED", banco.getDocuments(New FilterList With {.DocumentId = CInt(id)}).Documents.Single().InnerStatus)
+        Finally
+            Sql("DELETE FROM tbGAIADirectorios WHERE IDDirectorio = 29902")
+        End Try
+    End Sub
+
     ''' <summary>A password the platform refuses leaves the query not connected, saying why, and its query only asks to log in.</summary>
     <Test()> Public Sub DocumentosGAIA_ContrasenaErroneaNoConecta()
         Dim textos As List(Of String) = Nothing

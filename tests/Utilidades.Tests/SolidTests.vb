@@ -103,6 +103,31 @@
         End Try
     End Sub
 
+    ' "Incorporar en Obra" (the items' state query's action) on a ticked item: a project of the item,
+    ' its components the works, opened in the projects' screen (MGEO).
+    <Test()> Public Sub IncorporarEnObraAbreElProyectoDelArticulo()
+        Dim form As CIMnto = DirectCast(ShellSession.OpenProgram("CIESTADOARTICULOS"), CIMnto)
+        Dim obras As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraCabecera")
+        Try
+            form.Execute()
+            form.CheckRecord(Pantallas.Campo(form.Grid, "IDArticulo").IndexOf("A4-MESA"))
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Comando(form, "Incorporar en Obra").PerformClick(), DialogResult.OK)
+            CollectionAssert.AreEqual({"Proceso Completado"}, textos)
+
+            Dim obra As DataTable = obras.Filter(New StringFilterItem("NObra", "A4-MESA"))
+            Assert.AreEqual(1, obra.Rows.Count)
+            Assert.AreEqual(2, BusinessHelper.CreateBusinessObject("ObraTrabajo").Filter(New NumberFilterItem("IDObra", obra.Rows(0)("IDObra"))).Rows.Count)
+            Dim mgeo As Form = ShellSession.Shell.MdiChildren.Single(Function(f) f.GetType().Name = "MntoObras")
+            Assert.AreEqual("A4-MESA", Pantallas.Control(Of Control)(mgeo, "txtNObra").Text)
+        Finally
+            Pantallas.Cerrar()
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                Cyrinex.Expertis.Engine.DAL.AdminData.Execute("DELETE FROM tbObraTrabajo WHERE IDObra IN (SELECT IDObra FROM tbObraCabecera WHERE NObra = 'A4-MESA')", Cyrinex.Expertis.Engine.DAL.ExecuteCommand.ExecuteNonQuery, False)
+                Cyrinex.Expertis.Engine.DAL.AdminData.Execute("DELETE FROM tbObraCabecera WHERE NObra = 'A4-MESA'", Cyrinex.Expertis.Engine.DAL.ExecuteCommand.ExecuteNonQuery, False)
+            End Using
+        End Try
+    End Sub
+
     ''' <summary>The open file dialog gets the file and its Open button; any other dialog is answered OK and its text kept.</summary>
     Private Shared Function Elegir(ByVal f As Form, ByVal fichero As String, ByVal textos As List(Of String)) As DialogResult
         Dim nombre As System.Windows.Forms.ComboBox = Controles(f).OfType(Of System.Windows.Forms.ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)

@@ -31,3 +31,13 @@ SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001',
                           WHEN 'CSB43' THEN 'Extractos CSB43 (Q43)' ELSE e.nombmiembro END
   FROM xenumerate e
  WHERE e.nombenum IN ('enumGAIAProtocol', 'enumGAIARole', 'enumGAIATipoEnvioCorreo', 'enumGAIAFormatoFichero', 'enumGAIAModoFichero');
+-- "Descargar Ficheros Q43" (clsDescargarQ43): the bank statements (Q43) the platform holds for the
+-- company, downloaded to the folder of the CSB43 format (GAIADirectorios, whose folder the screen
+-- offers as the CSB43ORIG parameter's), on the bulk reading of CSB43 files, which reads that folder.
+INSERT INTO xaction (idaction, descaction, assembly, class, actionprogramtype, imagen, groupindex, orderingroup)
+VALUES (md5('xaction:clsDescargarQ43')::uuid, 'Descargar Ficheros Q43',
+        'Expertis.Application.ERP.FactElecCorreo', 'Cyrinex.Expertis.Application.ERP.FactElecCorreo.clsDescargarQ43', 0, NULL, 0, 0);
+INSERT INTO xactionprogram (idaction, idprograma)
+VALUES (md5('xaction:clsDescargarQ43')::uuid, md5('xprogram:MLECCSB43')::uuid);
+INSERT INTO xactiongroup (idaction, idgrupo)
+VALUES (md5('xaction:clsDescargarQ43')::uuid, '90000000-0000-0000-0000-000000000001');
