@@ -57,8 +57,8 @@ Public Class BdgCIGeneracionObraFinca
 
         Dim t As DataTable = CheckedRecords
 
-        Dim sec As New BdgFinca.StGeneracionObrasCampaña(CheckedRecords, CInt(result.IDObra), result.FechaDesde, result.FechaHasta)
-        Dim res As BdgFinca.StGeneracionObrasCampañaResult = ExpertisApp.ExecuteTask(Of BdgFinca.StGeneracionObrasCampaña, BdgFinca.StGeneracionObrasCampañaResult)(AddressOf BdgFinca.GeneracionObrasCampaña, sec)
+        Dim sec As New Business.Bodega.BdgFinca.StGeneracionObrasCampaña(CheckedRecords, CInt(result.IDObra), result.FechaDesde, result.FechaHasta)
+        Dim res As Business.Bodega.BdgFinca.StGeneracionObrasCampañaResult = ExpertisApp.ExecuteTask(Of Business.Bodega.BdgFinca.StGeneracionObrasCampaña, Business.Bodega.BdgFinca.StGeneracionObrasCampañaResult)(AddressOf Business.Bodega.BdgFinca.GeneracionObrasCampaña, sec)
 
         ' Offers to open a work only when generation reports no errors; it opens the first number
         ' in res.NObra.

@@ -1117,9 +1117,9 @@ Public Class AdvSearch
 #End Region
 
     Public Sub FindValue(ByVal varValueToFind As Object, ByVal strFindField As String, Optional ByRef Cancel As Boolean = False, Optional ByVal ByText As Boolean = True)
-        ' A value equal to an empty string does not query the search. It clears Value, Text
+        ' Nothing, or a value equal to an empty string, does not query the search. It clears Value, Text
         ' and every linked control.
-        If [Global].AreDifferents(varValueToFind, String.Empty) Then
+        If varValueToFind IsNot Nothing AndAlso [Global].AreDifferents(varValueToFind, String.Empty) Then
             ' The search object is created on first use and reused until EntityName changes.
             If mobjAdvancedSearch Is Nothing Then
                 mobjAdvancedSearch = New AdvancedSearch

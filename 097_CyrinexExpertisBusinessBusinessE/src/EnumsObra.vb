@@ -13,6 +13,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         cFijo = 2
         ProyectoHijoE2 = cFijo
         Contador = 4
+        ' A vineyard's campaign project, copied from a model project (005 BdgFinca).
+        Campaña = 3
         ' The projects screen's (044) copies: a control project, a billing one, a model (prototype).
         Control = cConstructora
         ParaControl = cConstructora
