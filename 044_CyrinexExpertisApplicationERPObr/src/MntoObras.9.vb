@@ -148,6 +148,7 @@ Partial Public Class MntoObras
 
     Protected Overridable Sub AccionNuevoTrabajo()
         ' Appending String.Empty turns null grid values into empty strings.
+        If GridTrabajos.RowCount = 0 Then NuevoTrabajo(0, String.Empty, String.Empty, String.Empty) : Exit Sub
         NuevoTrabajo(GridTrabajos("IDTrabajo"), GridTrabajos("IDTipoTrabajo") & String.Empty, GridTrabajos("IDSubTipoTrabajo") & String.Empty, GridTrabajos("SubSubTipoTrabajo") & String.Empty, False, Nothing, Nothing)
     End Sub
 

@@ -1,6 +1,8 @@
 ' 044 Obras: the projects screen (MGEO) opened from its menu item (Obras > Proyectos): it shows the seeded
 ' project P-EJ-01 and saves a change of its description; a work added below another through its "Nuevo
 ' Trabajo" dialog and a certification through its "Nueva Certificación" dialog are saved with the project.
+' A new work on a project without works goes to the root; a planned material line's quantity follows its
+' unit quantity (typed only on a manual line) and the total; a planned expense line without its work is refused.
 <TestFixture()> Public Class MntoObrasTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -58,6 +60,89 @@
             Assert.AreEqual(1, dt.Rows.Count)
             Assert.AreEqual("T-NUEVO", dt.Rows(0)("CodTrabajo"))
             Assert.AreEqual(3, CDbl(dt.Rows(0)("QPrev")))
+        Finally
+            Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnTrabajoNuevoEnUnProyectoSinTrabajosVaALaRaiz()
+        Dim IDObra As Integer = Datos.Obra()
+        Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoObras = AbrirObra(IDObra)
+        Try
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub()
+                                                             form.TabObras.SelectedTab = form.TabPageTrabajos
+                                                             GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.TabObras, New Object() {EventArgs.Empty})
+                                                         End Sub)
+            Assert.AreEqual(0, form.GridTrabajos.RowCount)
+            Dim accion As Cyrinex.Expertis.Engine.UI.Action = form.GridTrabajos.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Nuevo Trabajo")
+            Expertis.ScreenSupport.Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
+                Function(f As System.Windows.Forms.Form, texto As String)
+                    Dim dlg As Cyrinex.Expertis.Application.ERP.Obras.FrmAddTrabajos = TryCast(f, Cyrinex.Expertis.Application.ERP.Obras.FrmAddTrabajos)
+                    If dlg Is Nothing Then Return System.Windows.Forms.DialogResult.OK
+                    dlg.txtCodTrabajo.Text = "T-RAIZ"
+                    dlg.txtDescTrabajo.Text = "Replanteo"
+                    dlg.txtQPrev.Text = "1"
+                    Return System.Windows.Forms.DialogResult.OK
+                End Function)
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() Expertis.ScreenSupport.Pantallas.Comando(form, "Ok"))
+            Dim dt As DataTable = New ObraTrabajo().Filter(New NumberFilterItem("IDObra", IDObra))
+            Assert.AreEqual(1, dt.Rows.Count)
+            Assert.AreEqual("T-RAIZ", dt.Rows(0)("CodTrabajo"))
+            Assert.IsTrue(IsDBNull(dt.Rows(0)("IDTrabajoPadre")))
+        Finally
+            Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnaLineaDeMaterialPrevistoRecalculaSuCantidadYElTotal()
+        Dim IDObra As Integer = Datos.Obra()
+        Dim IDTrabajo As Integer = Datos.Trabajo(IDObra, 4)
+        Datos.Fila(New ObraMaterial(), "IDLineaMaterial", Datos.NuevoID(), "IDObra", IDObra, "IDTrabajo", IDTrabajo, "CodTrabajo", CStr(IDTrabajo), "QPrevTrabajo", 4, "IDMaterial", Datos.Material, _
+                   "QUnidad", 1, "QPrev", 4, "PrecioPrevMatA", 10, "ImpPrevMatA", 40, "Manual", False, "TipoIncremento", False, "Estado", 0, _
+                   "UdValoracion", 1, "Dto1", 0, "Dto2", 0, "Dto3", 0, "DtoVenta1", 0, "DtoVenta2", 0, "DtoVenta3", 0, "PrecioVentaA", 0, "ImpPrevMatVentaA", 0, _
+                   "MargenPrev", 0, "TipoFacturacion", 0, "Facturable", False, "Expedible", False, "Precio", 10)
+        Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoObras = AbrirObra(IDObra)
+        Try
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub()
+                                                             form.TabObras.SelectedTab = form.TabPageTrabajos
+                                                             Dim clic As Reflection.MethodInfo = GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                             clic.Invoke(form.TabObras, New Object() {EventArgs.Empty})
+                                                             form.TabTrabajos.TabPages("Previstos").Selected = True
+                                                             clic.Invoke(form.TabTrabajos, New Object() {EventArgs.Empty})
+                                                             form.TabPrevistos.TabPages("MaterialesPrev").Selected = True
+                                                             clic.Invoke(form.TabPrevistos, New Object() {EventArgs.Empty})
+                                                         End Sub)
+            Assert.AreEqual(1, form.GridMaterialPrev.RowCount)
+            ' Not a manual line: its quantity is the unit quantity times the work's, so it is not typed.
+            form.GridMaterialPrev.Row = 0
+            form.GridMaterialPrev.CurrentColumn = form.GridMaterialPrev.RootTable.Columns("QPrev")
+            form.GridMaterialPrev.EditMode = Janus.Windows.GridEX.EditMode.EditOn
+            System.Windows.Forms.Application.DoEvents()
+            Assert.IsNull(form.GridMaterialPrev.EditTextBox)
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() Expertis.ScreenSupport.Pantallas.Escribir(form.GridMaterialPrev, 0, "QUnidad", "3"))
+            Assert.AreEqual(12, CDbl(form.GridMaterialPrev.Value("QPrev")))
+            Assert.AreEqual(CDbl(form.GridMaterialPrev.Value("ImpPrevMatA")), CDbl(form.txtTotalPrev.Value))
+        Finally
+            Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnaLineaDeGastoPrevistoSinTrabajoNoSeAnade()
+        Dim IDObra As Integer = Datos.Obra()
+        Datos.Trabajo(IDObra, 2)
+        Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoObras = AbrirObra(IDObra)
+        Try
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub()
+                                                             form.TabObras.SelectedTab = form.TabPageTrabajos
+                                                             Dim clic As Reflection.MethodInfo = GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                             clic.Invoke(form.TabObras, New Object() {EventArgs.Empty})
+                                                             form.TabTrabajos.TabPages("Previstos").Selected = True
+                                                             clic.Invoke(form.TabTrabajos, New Object() {EventArgs.Empty})
+                                                             form.TabPrevistos.TabPages("GastosPrev").Selected = True
+                                                             clic.Invoke(form.TabPrevistos, New Object() {EventArgs.Empty})
+                                                         End Sub)
+            Dim textos As List(Of String) = Expertis.ScreenSupport.Pantallas.Responder(Sub() Expertis.ScreenSupport.Pantallas.Escribir(form.GridGastosPrev, -1, "QUnidad", "2"), System.Windows.Forms.DialogResult.OK)
+            Assert.That(textos, Has.Some.Contains("El Trabajo es un dato obligatorio."))
         Finally
             Expertis.ScreenSupport.Pantallas.Cerrar()
         End Try
