@@ -61,12 +61,12 @@ Public Class frmDevolucionPrecintas
         End If
 
         If lngDesde < Desde Then
-            ExpertisApp.GenerateMessage("El valor mínimo para Desde Precinta es |", , , Desde)
+            ExpertisApp.GenerateMessage("El valor mínimo para Desde Precinta es |", MessageBoxButtons.OK, MessageBoxIcon.Information, Desde)
             Exit Sub
         End If
 
         If lngHasta > Hasta Then
-            ExpertisApp.GenerateMessage("El valor máximo para Hasta Precinta es |", , , Hasta)
+            ExpertisApp.GenerateMessage("El valor máximo para Hasta Precinta es |", MessageBoxButtons.OK, MessageBoxIcon.Information, Hasta)
             Exit Sub
         End If
 
