@@ -74,7 +74,7 @@ Partial Public Class BdgOrigenVino
     Private Sub CargarComboBoxs()
 
         'Para rellenar el combo del los análisis
-        Dim odtCampos As DataTable = New BdgAnalisis().Filter()
+        Dim odtCampos As DataTable = New Business.Bodega.BdgAnalisis().Filter()
         If Not odtCampos Is Nothing AndAlso odtCampos.Rows.Count > 0 Then
             Dim oRows() As DataRow
             Dim oFil As Filter
@@ -205,7 +205,7 @@ Partial Public Class BdgOrigenVino
             Dim oFil As Filter
             Dim oResult As DataTable
             oFil = New Filter
-            odtFinca = New BdgFinca().Filter(New FilterItem("CFinca", FilterOperator.Equal, Me.grdEntradas.GetValue("CFinca")), , Nothing)
+            odtFinca = New Business.Bodega.BdgFinca().Filter(New FilterItem("CFinca", FilterOperator.Equal, Me.grdEntradas.GetValue("CFinca")), , Nothing)
             If Not odtFinca Is Nothing AndAlso odtFinca.Rows.Count > 0 Then
                 If Length(odtFinca.Rows(0)("IDObraCampaña")) > 0 Then
                     'Buscar la obra filtrando por unción del código de campaña, fecha que este en el rango de fechas de la obra y no tenga fecha de vencimiento o esta sea superior a la fecha actual

@@ -360,9 +360,9 @@ Partial Public Class BdgOrigenVino
                 ' Manual entries with any other deposit type keep the IndexImagen that
                 ' DataAparienciaNodo starts with.
                 Select Case CType(vinoExpl.TipoDeposito, TipoDeposito)
-                    Case TipoDeposito.Corriente, TipoDeposito.BarricaMadera, TipoDeposito.Botella
+                    Case TipoDeposito.Deposito, TipoDeposito.Barrica, TipoDeposito.Botellero
                         da.IndexImagen = 0
-                    Case TipoDeposito.GarrafaBolsa
+                    Case TipoDeposito.Jaulon
                         da.IndexImagen = 2
                 End Select
             Case OrigenTrazaVino.Uva

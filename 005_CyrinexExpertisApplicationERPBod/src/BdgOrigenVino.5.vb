@@ -372,9 +372,8 @@ Partial Public Class BdgOrigenVino
         vTable.Rows.Add(ExpertisApp.Traslate("Días Acumulados"), oRw("DiasD") & " dep / " & oRw("DiasBa") & " bar / " & oRw("DiasBo") & " bot")
 
         If oRw.Table.Columns.Contains("Origen") AndAlso oRw.Table.Columns.Contains("Origen") Then
-            ' mOrigenVino must hold at least one row whose Tipo is "Maduri"; First throws if
-            ' there is none.
-            Dim lOrigen As String = CType((From [oR] In mOrigenVino.Cast(Of Object)() Where CType([oR], DataRowView)("Tipo").ToString = "Maduri" Select CType([oR], DataRowView)("Origen")).First(), String)
+            ' The text of the wine's origin among the BdgOrigenVino enum's values.
+            Dim lOrigen As String = CType((From [oR] In mOrigenVino.Cast(Of Object)() Where CType([oR], DataRowView)("Value").ToString = oRw("Origen").ToString Select CType([oR], DataRowView)("Text")).FirstOrDefault(), String)
             ' Concatenating String.Empty turns a Nothing origin into an empty string.
             vTable.Rows.Add(ExpertisApp.Traslate("Origen"), lOrigen & String.Empty)
         End If

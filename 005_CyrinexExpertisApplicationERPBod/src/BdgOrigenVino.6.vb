@@ -37,6 +37,7 @@ Partial Public Class BdgOrigenVino
         Elaboracion
         Estancia
         Añada
+        FinalizarArbol
     End Enum
 #End Region
 
@@ -141,7 +142,7 @@ Partial Public Class BdgOrigenVino
                     Dim strIDAnalisis2 As String = dtRes.Rows(0).Item("IDAnalisis") & String.Empty
                     Dim strDescAnalisis2 As String
                     If Length(strIDAnalisis2) > 0 Then
-                        Dim dtAnalisis As DataTable = (New BdgAnalisis).SelOnPrimaryKey(strIDAnalisis2)
+                        Dim dtAnalisis As DataTable = (New Business.Bodega.BdgAnalisis).SelOnPrimaryKey(strIDAnalisis2)
                         If dtAnalisis.Rows.Count > 0 Then
                             strDescAnalisis2 = (dtAnalisis.Rows(0).Item("DescAnalisis") & String.Empty)
                         End If
@@ -202,11 +203,11 @@ Partial Public Class BdgOrigenVino
 
     ''' <summary>
     ''' Returns the first UIPanelGroup found walking up the Parent chain, starting with the object
-    ''' passed in.
+    ''' passed in; Nothing where no parent is one.
     ''' </summary>
     Private Function SearchParent(ByVal MyParent As Object) As Object
 
-        If TypeOf MyParent Is UIPanelGroup Then
+        If MyParent Is Nothing OrElse TypeOf MyParent Is UIPanelGroup Then
             Return MyParent
         Else
             Return SearchParent(MyParent.Parent)

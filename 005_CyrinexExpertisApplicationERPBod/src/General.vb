@@ -426,7 +426,7 @@ Module General
             ' When the tank is already present, and also when the search is cancelled, no Return
             ' is reached and the function returns Nothing.
             If R IsNot Nothing AndAlso R.Count > 0 Then
-                ExpertisApp.GenerateMessage("El depósito {0} ya está en el diagrama.", , , Quoted(CStr(dr("IDDeposito"))))
+                ExpertisApp.GenerateMessage("El depósito {0} ya está en el diagrama.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, Quoted(CStr(dr("IDDeposito"))))
 
             Else
                 Dim rv As DataRow()

@@ -80,7 +80,7 @@ Public Class frmLanzarCosteVendimiaAgrup
         ' Load runs after the caller's property setters, so a harvest given by the caller is kept
         ' and only an empty one takes the latest harvest.
         If Length(Me.cboIDVendimia.Value) = 0 Then
-            Me.cboIDVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+            Me.cboIDVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
         End If
 
         ' Same rule for the date: an empty date defaults to today.
@@ -144,7 +144,7 @@ Public Class frmLanzarCosteVendimiaAgrup
         Dim l As List(Of Object) = (From row In Dt.AsEnumerable() _
                           Select row("IDTipo")).Distinct().ToList()
         If (Not l Is Nothing AndAlso l.Count > 0) Then
-            e.Filter.Add(New InListFilterItem("IDTipo", l.ToArray(), FilterType.NotIn))
+            e.Filter.Add(New InListFilterItem("IDTipo", l.ToArray(), FilterType.String))
         End If
     End Sub
 End Class

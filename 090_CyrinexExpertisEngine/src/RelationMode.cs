@@ -79,6 +79,8 @@ namespace Cyrinex.Expertis.Engine
         // ... and 025 EMCS's DAA link dialog OneRowOneRecord for a grid bound on its own.
         OneRowOneRecord = NoRelation,
         // ... and the files' parameters dialog (034 frmMtoFicheroParametros), whose grid is read on its own.
-        Inner = NoRelation
+        Inner = NoRelation,
+        // The deposits' screen's wines (005 BdgDeposito), linked to the deposit shown through IDDeposito.
+        Child = ChildMode
     }
 }

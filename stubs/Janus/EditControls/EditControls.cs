@@ -61,6 +61,16 @@ namespace Janus.Windows.EditControls
     public class UICheckBox : CheckBox
     {
         public UICheckBox() { }
+        Icon icon;
+        /// <summary>The icon a button-like check box shows (its Image).</summary>
+        public Icon Icon { get { return icon; } set { icon = value; if (value != null) { try { Image = value.ToBitmap(); } catch (ArgumentException) { } } } }
+        ToolTip toolTip;
+        /// <summary>The text shown when the mouse rests on the check box.</summary>
+        public string ToolTipText
+        {
+            get { return toolTip == null ? string.Empty : toolTip.GetToolTip(this); }
+            set { if (toolTip == null) toolTip = new ToolTip(); toolTip.SetToolTip(this, value); }
+        }
         public VisualStyle VisualStyle { get; set; }
         public bool UseThemes { get; set; }
         public object CheckedValue { get; set; } = true;
