@@ -96,6 +96,8 @@ Public Class AvanceTrabajo
                 End If
                 drRow("AvReal") = xRound(data.AvanceReal, 2)
                 drRow("AvanceAutomatico") = data.AvanceAutomatico
+                drRow("Cerrado") = False
+                drRow("PeriodoRecalculado") = False
                 drRow("AvancePrevistoCliente") = 0
                 drRow("PorcentajePrevistoCliente") = 0
                 drRow("AvanceRealCliente") = 0
@@ -395,7 +397,7 @@ Public Class AvanceTrabajo
             Dim f As New Filter
 
             f.Add(New NumberFilterItem("IDTrabajo", data.IDTrabajo))
-            dt = New ObraTrabajoAvance().Filter(f)
+            dt = New ObraTrabajoAvance().Filter(f, "Periodo")
             If dt.Rows.Count > 0 Then
                 Dim OFDif As Filter
                 Dim Res As String
@@ -418,8 +420,7 @@ Public Class AvanceTrabajo
                 dr("IDAvance") = AdminData.GetAutoNumeric
                 dr("IDTrabajo") = data.IDTrabajo
                 dr("TipoPeriodo") = dt.Rows(0)("TipoPeriodo")
-                ' Takes the last row of the table as the latest period, so it relies on rows
-                ' coming back in period order.
+                ' The rows come in period order: the last one is the latest period.
                 dr("Periodo") = dt.Rows.Count + 1
                 dr("FechaInicio") = CDate(dt.Rows(dt.Rows.Count - 1)("FechaFin")).AddDays(1)
                 ' The new period has the same day span as the last one. A last period from day

@@ -1532,7 +1532,7 @@ ALTER TABLE "tbObraTrabajoAnalitica" ADD COLUMN IF NOT EXISTS "FechaModificacion
 ALTER TABLE "tbObraTrabajoAnalitica" ADD COLUMN IF NOT EXISTS "UsuarioAudi" varchar(300);
 
 -- tbObraTrabajoAvance
-CREATE TABLE IF NOT EXISTS "tbObraTrabajoAvance" ("IDTrabajoAvance" integer NOT NULL, PRIMARY KEY ("IDTrabajoAvance"));
+CREATE TABLE IF NOT EXISTS "tbObraTrabajoAvance" ("IDAvance" integer NOT NULL, PRIMARY KEY ("IDAvance"));
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "IDTrabajo" integer;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "FechaInicio" timestamp;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "FechaFin" timestamp;
@@ -1545,6 +1545,14 @@ ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "PorcentajePrevisto" 
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "PorcentajeRealCliente" double precision;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "PorcentajeRealProduccion" double precision;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "QPrevTrabajo" double precision;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "Periodo" integer;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "TipoPeriodo" integer;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "AvReal" double precision;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "PeriodoRecalculado" boolean;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "AvancePrevistoCliente" double precision;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "PorcentajePrevistoCliente" double precision;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "AvancePrevistoProduccion" double precision;
+ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "PorcentajePrevistoProduccion" double precision;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "FechaCreacionAudi" timestamp;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "FechaModificacionAudi" timestamp;
 ALTER TABLE "tbObraTrabajoAvance" ADD COLUMN IF NOT EXISTS "UsuarioAudi" varchar(300);

@@ -33,7 +33,7 @@ namespace Janus.Windows.GridEX
 
         // edit tracking
         object editInitialValue;
-        object pendingValue; bool hasPendingValue;
+        object pendingValue; bool hasPendingValue, cancelledValue;
         bool inCellEdit;
         int editedRowIndex = -1;
         bool rowDirty;
@@ -1322,7 +1322,7 @@ namespace Janus.Windows.GridEX
             if (ee.Cancel) { e.Cancel = true; return; }
             inCellEdit = true;
             editInitialValue = value;
-            hasPendingValue = false;
+            hasPendingValue = false; cancelledValue = false;
             if (c.EditType == EditType.Custom)
             {
                 var ie = new InitCustomEditEventArgs(GetRow(e.RowIndex), c, value);
@@ -1370,6 +1370,7 @@ namespace Janus.Windows.GridEX
             {
                 dgv.CancelEdit();
                 hasPendingValue = false;
+                cancelledValue = true;
                 return;
             }
             pendingValue = ue.Value; hasPendingValue = true;
@@ -1392,6 +1393,8 @@ namespace Janus.Windows.GridEX
             var c = ColumnOfDgv(e.ColumnIndex);
             if (c == null) return;
             if (c.ActAsSelector) return;
+            // a cancelled edit keeps the value the cell had (Mono's DataGridView commits it all the same)
+            if (cancelledValue && e.RowIndex < bs.Count) { cancelledValue = false; updating++; try { SetItemValue(GetRow(e.RowIndex), c, editInitialValue ?? DBNull.Value); } finally { updating--; } return; }
             if (inCellEdit || hasPendingValue)
             {
                 bool changed = hasPendingValue;
