@@ -226,7 +226,7 @@ Partial Public Class BdgCIEntradas
         End If
         Me.Grid.DataSource = Nothing
         Me.Grid.DataSource = dt
-        FormBase.BindEditEvents(dt)
+        Me.BindEditEvents(dt)
 
     End Sub
 

@@ -58,7 +58,7 @@ Partial Public Class BdgCIEntradasDeposito
 
         ' Datos Vendimia
 
-        mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object())
+        mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object())
 
     End Sub
 

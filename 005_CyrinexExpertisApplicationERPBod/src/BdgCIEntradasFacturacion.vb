@@ -110,7 +110,7 @@ Public Class BdgCIEntradasFacturacion
         Dim objParametro As New Business.Bodega.BdgParametro
         mstrIDMercado = objParametro.Mercado
 
-        mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+        mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
     End Sub
 
     Private Sub LoadEnums()

@@ -102,7 +102,7 @@ Public Class BdgCIEntradasFinca
     Private Sub LoadERPData()
 
         Me.mstrIDMercado = (New BdgParametro).Mercado()
-        Me.mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+        Me.mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
 
     End Sub
 

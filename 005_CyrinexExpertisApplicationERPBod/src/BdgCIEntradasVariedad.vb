@@ -65,7 +65,7 @@ Public Class BdgCIEntradasVariedad
         mstrIDMercado = odParametro.Mercado
 
         ' The dummy Object only fills the task signature.
-        mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+        mintUltimaVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
 
     End Sub
 

@@ -76,14 +76,14 @@ Partial Public Class BdgEntrada
     End Sub
 
     Private Sub TratarCosteKgUva()
-        ' The cost is reset first so it stays 0 when there is no variety or no row exists for the
-        ' harvest.
+        ' The cost is reset first so it stays 0 when there is no variety, no harvest yet (the variety's
+        ' binding can be filled before the harvest's) or no row exists for the harvest.
         Me.ntbCosteKgUva.Text = 0
-        If Length(FwiIDVariedad.Value) > 0 Then
+        If Length(FwiIDVariedad.Value) > 0 AndAlso IsNumeric(Me.FwiVendimia.Text) Then
             Dim TipoVariedad As BdgTipoVariedad = ExpertisApp.ExecuteTask(Of String, BdgTipoVariedad)( _
                                                  AddressOf BdgProcesoEntrada.TipoVariedad, _
                                                  CStr(FwiIDVariedad.Value))
-            Dim BdgVendimia As New BdgVendimia
+            Dim BdgVendimia As New Business.Bodega.BdgVendimia
             Dim oDT As DataTable
             oDT = BdgVendimia.SelOnPrimaryKey(Me.FwiVendimia.Text)
             If Not IsNothing(oDT) AndAlso oDT.Rows.Count > 0 Then
@@ -107,10 +107,10 @@ Partial Public Class BdgEntrada
             Dim TipoVariedad As BdgTipoVariedad = ExpertisApp.ExecuteTask(Of String, BdgTipoVariedad)( _
                                                  AddressOf BdgProcesoEntrada.TipoVariedad, _
                                                  CStr(FwiIDVariedad.Value))
-            Dim BdgVendimia As New BdgVendimia
-            MyArtDesc.IDArticulo = ExpertisApp.ExecuteTask(Of BdgVendimia.StArticuloUva, String)( _
-                                   AddressOf BdgVendimia.ArticuloUva, _
-                                   New BdgVendimia.StArticuloUva(Me.FwiVendimia.Text, TipoVariedad))
+            Dim BdgVendimia As New Business.Bodega.BdgVendimia
+            MyArtDesc.IDArticulo = ExpertisApp.ExecuteTask(Of Business.Bodega.BdgVendimia.StArticuloUva, String)( _
+                                   AddressOf Business.Bodega.BdgVendimia.ArticuloUva, _
+                                   New Business.Bodega.BdgVendimia.StArticuloUva(Me.FwiVendimia.Text, TipoVariedad))
             Dim Articulo As Articulo
             Dim oDT As DataTable
             Articulo = New Articulo

@@ -101,7 +101,7 @@ Partial Public Class BdgEntrada
         mblComprobarDesglose = objBdgParam.ComprobarDesgloseEntradaUva
         ' The latest vintage serves two purposes. It is the default for new records, and it is
         ' the reference that decides the editing state on navigation.
-        mlngVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+        mlngVendimia = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
 
         EnumData.PopulateValueList("BdgTipoVariedad", jsgCartillista.Columns("TipoVariedad"))
         EnumData.PopulateValueList("BdgTipoVariedad", GridFacturacion.Columns("TipoVariedad"))

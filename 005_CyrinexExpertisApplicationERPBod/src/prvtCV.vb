@@ -565,7 +565,7 @@ Partial Public Class prvtCV : Inherits System.Windows.Forms.UserControl : Implem
     End Property
 
     Public ReadOnly Property NeededData( _
-     Optional ByVal Action As DataProviderActions = DataProviderActions.Default) _
+     ByVal Action As DataProviderActions) _
      As Engine.RelatedData Implements Engine.UI.INeedData.NeededData
         Get
 

@@ -1408,13 +1408,15 @@ namespace Cyrinex.Expertis.Engine.BE
 
         public static void GenerateError(string message)
         {
-            string msg = AdminData.GetMessageText(message);
+            // Through the service's proxy, so that a screen raising the error (no call context of its
+            // own) reads the message's text as a business call does.
+            string msg = new ApplicationService().GetMessageText(message);
             throw new Exception(msg);
         }
 
         public static void GenerateError(string message, params object[] parameters)
         {
-            string msg = AdminData.GetMessageText(message);
+            string msg = new ApplicationService().GetMessageText(message);
             msg = Global.ParseFormatString(msg, parameters);
             throw new Exception(msg);
         }

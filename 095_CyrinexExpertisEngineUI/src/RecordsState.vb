@@ -25,6 +25,10 @@ Public Enum RecordsState
     View = Saved
     Current = Saved
     Deleted = 5
+    ' ... and the grape intake (005's BdgEntrada): a record shown and checked (ValidData), a
+    ' record with changes (Changed).
+    ValidData = Saved
+    Changed = Modified
     ' ... and the tariff screen (059): a record shown (DataBrowsing), being edited (DataEditing)
     ' and a new record (DataAdding).
     DataBrowsing = Saved

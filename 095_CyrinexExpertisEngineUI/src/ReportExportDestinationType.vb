@@ -8,4 +8,7 @@ Public Enum ReportExportDestinationType
     Printer
     ' The purchase offers' name for a file on disk.
     Disk = DiskFile
+    ' The grape intake's tickets handed to an application object: there is none here, the
+    ' report is shown.
+    ApplicationObject = NoDestination
 End Enum

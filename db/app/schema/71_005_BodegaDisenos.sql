@@ -19,6 +19,3 @@ CREATE OR REPLACE VIEW "vfrmBdgConfiguracionVariable" AS
 SELECT c."IDConfiguracionVariable", c."IDConfiguracion", c."IDVariable", v."DescVariable", c."Orden"
 FROM "tbBdgDiagramaConfiguracionVariable" c
 LEFT JOIN "tbBdgVariable" v ON v."IDVariable" = c."IDVariable";
--- The analysis variables the design's grid offers to pick from (its advanced search).
-CREATE OR REPLACE VIEW "advBdgVariable" AS
-SELECT "IDVariable", "DescVariable", "Abreviatura", "UdMedida" FROM "tbBdgVariable";
