@@ -197,7 +197,7 @@ Partial Public Class BdgFincaAnalisis
             Me.AddDataItem(oFincaVariable)
 
             'Inicializar el combo de análisis
-            mAnalisisDt = New BdgAnalisis().Filter()
+            mAnalisisDt = New Cyrinex.Expertis.Business.Bodega.BdgAnalisis().Filter()
             Me.AnalisisCmb.DataSource = mAnalisisDt
             Me.AnalisisCmb.DisplayMember = c.DescAnalisis
             Me.AnalisisCmb.ValueMember = c.IDAnalisis
@@ -229,7 +229,7 @@ Partial Public Class BdgFincaAnalisis
             End If
 
             'Inicializar los combos de selección de input
-            mVariableDt = New BdgVariable().Filter()
+            mVariableDt = New Cyrinex.Expertis.Business.Bodega.BdgVariable().Filter()
             mVariableValorDt = New BdgVariableValor().Filter()
 
             Dim vendimias As DataTable = New DataTable()
@@ -238,7 +238,7 @@ Partial Public Class BdgFincaAnalisis
             vendimias.Columns.Add().DataType = GetType(Integer)
             vendimias.Rows.Add(New Object() {Date.Today.Year})
 
-            Dim oVendimia As BdgVendimia = New BdgVendimia()
+            Dim oVendimia As New Cyrinex.Expertis.Business.Bodega.BdgVendimia()
             Dim dtVendimias As DataTable = oVendimia.Filter(c.Vendimia)
 
             If dtVendimias.Rows.Count > 0 Then
@@ -496,7 +496,7 @@ Partial Public Class BdgFincaAnalisis
                         OrElse e.Value > Me.VariableGrd.Value(c.Maximo) Then
                         e.Cancel = True
                         Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage( _
-                            "El valor no se encuentra dentro del rango definido para esa variable.", , Windows.Forms.MessageBoxIcon.Error)
+                            "El valor no se encuentra dentro del rango definido para esa variable.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                     Else
                         Me.VariableGrd.Value(c.ValorNumerico) = e.Value
                     End If

@@ -85,7 +85,7 @@ Partial Public Class BdgAnalisis
         Me.CmbEstado.DataSource = EnumData.EnumView("enumBdgEstadoAnalisisGen")
         Me.CmbEstadoNew.DataSource = EnumData.EnumView("enumBdgEstadoAnalisisGen")
 
-        Dim DtVendimias As DataTable = New BdgVendimia().Filter("Vendimia")
+        Dim DtVendimias As DataTable = New Cyrinex.Expertis.Business.Bodega.BdgVendimia().Filter("Vendimia")
         ' Makes the current year selectable even when no vintage exists for it yet. Rows.Add with
         ' one value assumes Vendimia is the first column of the table.
         If DtVendimias.Select("Vendimia = " & Today.Date.Year).Length <= 0 Then

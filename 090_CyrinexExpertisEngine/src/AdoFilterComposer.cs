@@ -156,6 +156,14 @@ namespace Cyrinex.Expertis.Engine
 		}
 
 		/// <summary>
+		/// The condition of a date column in the syntax of a DataView's RowFilter (the vineyards' analyses of a day).
+		/// </summary>
+		public static string ComposeDateFilter(string fieldName, FilterOperator @operator, DateTime value)
+		{
+			return new AdoFilterComposer().ComposeFilterItem(new DateFilterItem(fieldName, @operator, value));
+		}
+
+		/// <summary>
 		/// The condition of a text column in the syntax of a DataView's RowFilter (the organisation
 		/// charts' children of a node).
 		/// </summary>

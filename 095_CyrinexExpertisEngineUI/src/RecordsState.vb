@@ -188,4 +188,6 @@ Public Enum RecordsState
     Visualizar = Saved
     Canceled = Saved
     CancelEdit = Saved
+    ' The vineyards' analyses (005): the rows of its query shown (ShowingRows).
+    ShowingRows = Saved
 End Enum

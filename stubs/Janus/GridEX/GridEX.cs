@@ -613,7 +613,8 @@ namespace Janus.Windows.GridEX
         public int Col
         {
             get { return dgv.CurrentCell == null ? -1 : ColumnOfDgv(dgv.CurrentCell.ColumnIndex)?.Index ?? -1; }
-            set { var c = value >= 0 && value < rootTable.Columns.Count ? rootTable.Columns[value] : null; if (c != null) CurrentColumn = c; }
+            // a hidden column gives the current cell to the next visible one after it (007's analyses' calendar)
+            set { int i = value; while (i >= 0 && i < rootTable.Columns.Count && !rootTable.Columns[i].Visible) i++; var c = i >= 0 && i < rootTable.Columns.Count ? rootTable.Columns[i] : null; if (c != null) CurrentColumn = c; }
         }
         public GridEXColumn CurrentColumn
         {

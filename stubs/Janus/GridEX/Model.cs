@@ -253,7 +253,8 @@ namespace Janus.Windows.GridEX
                 return valueList;
             }
         }
-        public bool EditValueList { get; set; }
+        // the list the cell's editor offers: the column's value list
+        public GridEXValueListItemCollection EditValueList { get { return ValueList; } set { valueList = value; if (value != null) value.Changed += (s, e) => Changed(true); Changed(true); } }
         public bool LimitToList { get; set; }
         public ComboStyle CompareTarget { get; set; }
         public bool Selectable { get; set; } = true;
