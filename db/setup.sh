@@ -1,7 +1,7 @@
 #!/bin/bash
 # Creates and loads the program's databases on the local PostgreSQL, which stands in for SQL
-# Server (see stubs/SqlServerOnPostgres): the system database wi_sys and the application
-# database wi_app, both owned by the login role expertis (password expertis), the role that
+# Server (see stubs/SqlServerOnPostgres): the system database expertis_sys and the application
+# database expertis_app, both owned by the login role expertis (password expertis), the role that
 # config/System.config and the xDataBase rows name. Drops and creates them anew on every run.
 #
 # Run as root (it becomes the postgres user) or as the postgres user, with the server started
@@ -11,8 +11,8 @@ cd "$(dirname "$0")"
 
 ROLE=expertis
 PASSWORD=expertis
-SYSDB=wi_sys
-APPDB=wi_app
+SYSDB=expertis_sys
+APPDB=expertis_app
 
 if [ "$(id -un)" = "postgres" ]; then
     PSQL=(psql -X -q -v ON_ERROR_STOP=1)
@@ -75,15 +75,15 @@ own_sql $APPDB < common/90_fold_names.sql
 # (AdminData.GetData("xUser", ...), the access log): they are reached there as foreign tables.
 su_sql $APPDB <<SQL
 CREATE EXTENSION IF NOT EXISTS postgres_fdw;
-CREATE SERVER wi_system FOREIGN DATA WRAPPER postgres_fdw
+CREATE SERVER expertis_system FOREIGN DATA WRAPPER postgres_fdw
     OPTIONS (host 'localhost', dbname '$SYSDB');
-CREATE USER MAPPING FOR $ROLE SERVER wi_system OPTIONS (user '$ROLE', password '$PASSWORD');
-GRANT USAGE ON FOREIGN SERVER wi_system TO $ROLE;
+CREATE USER MAPPING FOR $ROLE SERVER expertis_system OPTIONS (user '$ROLE', password '$PASSWORD');
+GRANT USAGE ON FOREIGN SERVER expertis_system TO $ROLE;
 SQL
 own_sql $APPDB <<SQL
-IMPORT FOREIGN SCHEMA public FROM SERVER wi_system INTO public;
+IMPORT FOREIGN SCHEMA public FROM SERVER expertis_system INTO public;
 CREATE SCHEMA standin_system;
-IMPORT FOREIGN SCHEMA standin LIMIT TO (name_case) FROM SERVER wi_system INTO standin_system;
+IMPORT FOREIGN SCHEMA standin LIMIT TO (name_case) FROM SERVER expertis_system INTO standin_system;
 INSERT INTO standin.name_case SELECT lname, name FROM standin_system.name_case ON CONFLICT (lname) DO NOTHING;
 SQL
 load_dir $APPDB app/procedures

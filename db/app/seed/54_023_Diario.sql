@@ -23,7 +23,7 @@ UPDATE tbplancontable SET eliminacion = true WHERE idejercicio = 'DIA24E' AND id
 
 INSERT INTO tbmaestroconsolidacion (idejercicio, idempresaconsolidacion, idejercicioconsolidacion, descempresaconsolidacion,
                                     databasenameconsolidacion, esquema, porcentaje, fechaultimaconsolidacion)
-VALUES ('DIA24C', 'd0000000-0000-0000-0000-000000000001', 'DIA24', 'Empresa', 'wi_app', 'public', 100, '2024-12-31')
+VALUES ('DIA24C', 'd0000000-0000-0000-0000-000000000001', 'DIA24', 'Empresa', 'expertis_app', 'public', 100, '2024-12-31')
 ON CONFLICT DO NOTHING;
 
 INSERT INTO tbdiariocontable (idapunte, idejercicio, nasiento, fechaapunte, idtipoapunte, idccontable, descapunte, dh,

@@ -28,11 +28,11 @@ VALUES ('e0000000-0000-0000-0000-000000000001', 'Empresa', true,
         'b0000000-0000-0000-0000-000000000001', NULL);
 
 -- The data database: a SQL Server connection string, as the settings of a SQL Server site hold it;
--- the stand-in reads it as the local PostgreSQL database wi_app (see db/setup.sh).
+-- the stand-in reads it as the local PostgreSQL database expertis_app (see db/setup.sh).
 INSERT INTO xdatabase (idbasedatos, basedatos, connectionstring, descbasedatos, imagen, idempresa,
                        idmenu, modoimagen, statusbarcolor, statusbaricon)
-VALUES ('d0000000-0000-0000-0000-000000000001', 'wi_app',
-        'Data Source=localhost;Initial Catalog=wi_app;User ID=expertis;Password=expertis',
+VALUES ('d0000000-0000-0000-0000-000000000001', 'expertis_app',
+        'Data Source=localhost;Initial Catalog=expertis_app;User ID=expertis;Password=expertis',
         'Datos', NULL, 'e0000000-0000-0000-0000-000000000001', NULL, 0, NULL, NULL);
 
 INSERT INTO xgroup (idgrupo, descgrupo, idempresa, admin, idmenu, counterid)
