@@ -7,23 +7,31 @@ Partial Public Class ProcesoFacturacionVenta
         Return Not propuesta Is Nothing AndAlso Not propuesta.PropuestaLineas Is Nothing AndAlso propuesta.PropuestaLineas.Columns.Contains("IDLocalVencimiento")
     End Function
 
-    ''' <summary>
-    ''' Saves each proposed invoice of a promotion's due dates in its own transaction: its header
-    ''' (numbered by its counter, with the date, declaration date and year the user gave, its totals and
-    ''' the kind of invoice), its lines, and the due dates it invoices (ObraPromoLocalVencimiento: Facturado,
-    ''' IDFactura). A due date already invoiced rolls its invoice back with an error in the log; the
-    ''' others go on. The log lists the invoices made.
-    ''' </summary>
+    ''' <summary>Saves a promotion's due dates (ObraPromoLocalVencimiento) as GrabarVencimientos does.</summary>
     Public Shared Function GrabarPromocion(ByVal propuesta As ResultFacturacion, ByVal tipo As enumTipoFactura, ByVal services As ServiceProvider) As ResultFacturacion
+        Return GrabarVencimientos(propuesta, tipo, services, "ObraPromoLocalVencimiento", "IDLocalVencimiento")
+    End Function
+
+    ''' <summary>
+    ''' Saves each proposed invoice of due dates (a promotion's ObraPromoLocalVencimiento, a project's
+    ''' billing milestones ObraTrabajoFacturacion: the entity and the key its proposal lines carry) in its
+    ''' own transaction: its header (numbered by its counter, with the date, declaration date and year
+    ''' given, its totals and the kind of invoice), its lines (with their project and work, if the
+    ''' proposal has them), and the due dates it invoices (Facturado, IDFactura, and IDLineaFactura where
+    ''' the entity has it). A due date already invoiced rolls its invoice back with an error in the log;
+    ''' the others go on. The log keeps the proposal's and lists the invoices made.
+    ''' </summary>
+    Public Shared Function GrabarVencimientos(ByVal propuesta As ResultFacturacion, ByVal tipo As enumTipoFactura, ByVal services As ServiceProvider, ByVal entidad As String, ByVal clave As String) As ResultFacturacion
         Dim r As New ResultFacturacion
         r.PropuestaFacturas = propuesta.PropuestaFacturas
         r.PropuestaLineas = propuesta.PropuestaLineas
+        r.Log = propuesta.Log
         If propuesta.PropuestaFacturas Is Nothing Then Return r
         For Each drFra As DataRow In propuesta.PropuestaFacturas.Select()
             Try
                 AdminData.BeginTx()
-                Dim lineas() As DataRow = propuesta.PropuestaLineas.Select("IDFactura = " & drFra("IDFactura"), "IDLocalVencimiento")
-                Dim dtCab As DataTable = GrabarFacturaPromocion(drFra, lineas, tipo, services)
+                Dim lineas() As DataRow = propuesta.PropuestaLineas.Select("IDFactura = " & drFra("IDFactura"), clave)
+                Dim dtCab As DataTable = GrabarFacturaVencimientos(drFra, lineas, tipo, services, entidad, clave)
                 AdminData.CommitTx(True)
                 For Each drP As DataRow In lineas
                     drP("IDFactura") = dtCab.Rows(0)("IDFactura")
@@ -39,7 +47,7 @@ Partial Public Class ProcesoFacturacionVenta
         Return r
     End Function
 
-    Private Shared Function GrabarFacturaPromocion(ByVal drFra As DataRow, ByVal lineas() As DataRow, ByVal tipo As enumTipoFactura, ByVal services As ServiceProvider) As DataTable
+    Private Shared Function GrabarFacturaVencimientos(ByVal drFra As DataRow, ByVal lineas() As DataRow, ByVal tipo As enumTipoFactura, ByVal services As ServiceProvider, ByVal entidad As String, ByVal clave As String) As DataTable
         Dim dtCab As DataTable = New FacturaVentaCabecera().AddNew()
         Dim drCab As DataRow = dtCab.NewRow
         drCab("IDFactura") = AdminData.GetAutoNumeric
@@ -59,7 +67,7 @@ Partial Public Class ProcesoFacturacionVenta
         dtCab.Rows.Add(drCab)
 
         Dim dtLin As DataTable = New FacturaVentaLinea().AddNew()
-        Dim oVto As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraPromoLocalVencimiento")
+        Dim oVto As BusinessHelper = BusinessHelper.CreateBusinessObject(entidad)
         Dim dtVtos As DataTable = Nothing
         For Each drP As DataRow In lineas
             Dim drLin As DataRow = dtLin.NewRow
@@ -68,22 +76,26 @@ Partial Public Class ProcesoFacturacionVenta
             For Each campo As String In New String() {"IDArticulo", "DescArticulo", "Cantidad", "Precio", "Dto1", "Dto2", "Dto3", "UdValoracion", "Importe", "ImporteA", "ImporteB", "IDTipoIva", "ImpIva"}
                 drLin(campo) = drP(campo)
             Next
+            For Each campo As String In New String() {"IDObra", "IDTrabajo"}
+                If drP.Table.Columns.Contains(campo) Then drLin(campo) = drP(campo)
+            Next
             dtLin.Rows.Add(drLin)
 
-            Dim dtV As DataTable = oVto.SelOnPrimaryKey(drP("IDLocalVencimiento"))
+            Dim dtV As DataTable = oVto.SelOnPrimaryKey(drP(clave))
             Dim drV As DataRow = dtV.Rows(0)
             If Nz(drV("Facturado"), False) Then
-                ApplicationService.GenerateError("El vencimiento | ya se ha facturado.", drP("IDLocalVencimiento"))
+                ApplicationService.GenerateError("El vencimiento | ya se ha facturado.", drP(clave))
             End If
             drV("Facturado") = True
             drV("IDFactura") = drCab("IDFactura")
+            If drV.Table.Columns.Contains("IDLineaFactura") Then drV("IDLineaFactura") = drLin("IDLineaFactura")
             If dtVtos Is Nothing Then dtVtos = dtV.Clone
             dtVtos.ImportRow(drV)
         Next
 
         BusinessHelper.UpdateTable(GetType(FacturaVentaCabecera).Name, dtCab)
         BusinessHelper.UpdateTable(GetType(FacturaVentaLinea).Name, dtLin)
-        If Not dtVtos Is Nothing Then BusinessHelper.UpdateTable("ObraPromoLocalVencimiento", dtVtos)
+        If Not dtVtos Is Nothing Then BusinessHelper.UpdateTable(entidad, dtVtos)
         Return dtCab
     End Function
 
