@@ -52,8 +52,8 @@ Public Class BdgCIGestionEntradasVino
         e.Filter.Add("NEntrada", FilterOperator.GreaterThanOrEqual, FwiNEntradaD.Text, FilterType.Numeric)
         e.Filter.Add("NEntrada", FilterOperator.LessThanOrEqual, FwiNEntradaH.Text, FilterType.Numeric)
 
-        e.Filter.Add("IDProveedor", FilterOperator.GreaterThanOrEqual, FwiIDProveedorD.Text, FilterType.Numeric)
-        e.Filter.Add("IDProveedor", FilterOperator.LessThanOrEqual, FwiIDProveedorH.Text, FilterType.Numeric)
+        e.Filter.Add("IDProveedor", FilterOperator.GreaterThanOrEqual, FwiIDProveedorD.Text, FilterType.String)
+        e.Filter.Add("IDProveedor", FilterOperator.LessThanOrEqual, FwiIDProveedorH.Text, FilterType.String)
 
         e.Filter.Add("Fecha", FilterOperator.GreaterThanOrEqual, FwiFechaD.Text, FilterType.Date)
         e.Filter.Add("Fecha", FilterOperator.LessThanOrEqual, FwiFechaH.Text, FilterType.Date)

@@ -190,4 +190,6 @@ Public Enum RecordsState
     CancelEdit = Saved
     ' The vineyards' analyses (005): the rows of its query shown (ShowingRows).
     ShowingRows = Saved
+    ' The wine entries (005): a new record being added (AddingNew).
+    AddingNew = [New]
 End Enum

@@ -441,6 +441,10 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         CodigoNomenclaturaCombinada = 202
         UnidadTransporteIntracomunitario = 350
         CodigosSYNOLORExpedidor = 400
+        ' The SYNOLOR codes are one list: its companies and suppliers (the wine entries' sender, 005's
+        ' BdgEntradaVino) and its carriers (the wine entries query's receiver).
+        Empresa = CodigosSYNOLORExpedidor
+        Transportista = CodigosSYNOLORExpedidor
         CodigoEnfermedad = 500
     End Enum
 End Namespace

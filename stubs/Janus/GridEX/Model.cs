@@ -676,6 +676,7 @@ namespace Janus.Windows.GridEX
         public bool PreviewRow { get; set; }
         public int PreviewRowLines { get; set; }
         public int RowHeight { get; set; }
+        public int RowHeaderWidth { get; set; }
         public int HeaderLines { get; set; } = 1;
         public int ColumnSetRowCount { get; set; } = 1;
         public int ColumnSetHeaderLines { get; set; } = 1;
