@@ -12,7 +12,7 @@ Partial Public Class BdgDgrmFinca
 #Region "Menú"
     Private Sub MnuVerObra_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuVerObra.Click
         If Len(SelectedShape.Key) > 0 Then
-            Dim oBE As New BdgFinca
+            Dim oBE As New Business.Bodega.BdgFinca
             Dim dt As DataTable = oBE.SelOnPrimaryKey(SelectedShape.Key)
             If (Not dt Is Nothing) And dt.Rows.Count > 0 Then
                 If Length(dt.Rows(0)("IDObra")) > 0 Then
@@ -32,7 +32,7 @@ Partial Public Class BdgDgrmFinca
 
     Private Sub MnuVerObraCampaña_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuVerObraCampaña.Click
         If Len(SelectedShape.Key) > 0 Then
-            Dim oBE As New BdgFinca
+            Dim oBE As New Business.Bodega.BdgFinca
             Dim dt As DataTable = oBE.SelOnPrimaryKey(SelectedShape.Key)
             If (Not dt Is Nothing) And dt.Rows.Count > 0 Then
                 If Length(dt.Rows(0)("IDObraCampaña")) > 0 Then

@@ -6,4 +6,5 @@ Public Enum BdgTipoVariable
     Numerica = PorValor
     Numero = PorValor
     Numérico = PorValor
+    Numerico = PorValor
 End Enum

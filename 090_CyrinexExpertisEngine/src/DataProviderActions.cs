@@ -89,7 +89,10 @@ namespace Cyrinex.Expertis.Engine
         // The project budgets screen (042): the budget under the filter it gives (dpaSearchFirst), the data
         // read again, and the first, previous, next, last or a given record (its Navigating).
         dpaSearchFirst = All, dpaRefresh = Refresh, dpaMoveFirst = GoFirst, dpaMovePrevious = GoPrevious,
-        dpaMoveNext = GoNext, dpaMoveLast = GoLast, dpaMoveTo = GoRecord
+        dpaMoveNext = GoNext, dpaMoveLast = GoLast, dpaMoveTo = GoRecord,
+        // The vineyards' diagram (005 BdgDgrmFinca): a new record, and the record shown again after its
+        // changes are cancelled (as the resources diagram's Cancel).
+        dpaNewRecord = NewRecord, dpaResetFilter = Cancel
 			}
 			#endregion
 }

@@ -192,4 +192,7 @@ Public Enum RecordsState
     ShowingRows = Saved
     ' The wine entries (005): a new record being added (AddingNew).
     AddingNew = [New]
+    ' The vineyards' diagram (005): a record shown with no pending change (rstNormal), being edited (rstEditing).
+    rstNormal = Saved
+    rstEditing = Modified
 End Enum
