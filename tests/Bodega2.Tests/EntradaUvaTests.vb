@@ -25,18 +25,18 @@ Partial Public Class BodegaMaestrosTests
             Dim linea As DataRow = CType(variedades.DataSource, DataTable).Rows(0)
             Assert.AreEqual(1250, CDbl(linea("Neto")))
             Assert.AreEqual(100, CDbl(linea("Porcentaje")))
-            ' The must goes into the tank D005B (a second line beside the seeded one), as the harvest's red grape item.
+            ' The must goes into the tank D005E (a second line beside the seeded one), as the harvest's red grape item.
             Dim depositos As Grid = Pantallas.Control(Of Grid)(form, "jsgDepositos")
-            Pantallas.SinMensajes(Sub() Pantallas.Escribir(depositos, -1, "IDDeposito", "D005B"))
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(depositos, -1, "IDDeposito", "D005E"))
             Pantallas.SinMensajes(Sub() Pantallas.Escribir(depositos, 1, "IDArticulo", "V001-ART"))
             Pantallas.SinMensajes(Sub() Pantallas.Escribir(depositos, 1, "Cantidad", "1250"))
             Pantallas.SinMensajes(Sub() form.UpdateData())
             Assert.AreEqual(1250, CDbl(New BdgEntrada().SelOnPrimaryKey(900510).Rows(0)("Neto")))
             Assert.AreEqual(1250, CDbl(New BdgEntradaVariedad().Filter(New NumberFilterItem("IDEntrada", 900510)).Rows(0)("Neto")))
-            Dim dep As DataRow = New BdgEntradaDeposito().Filter(New NumberFilterItem("IDEntrada", 900510)).Select("IDDeposito = 'D005B' AND Cantidad = 1250")(0)
+            Dim dep As DataRow = New BdgEntradaDeposito().Filter(New NumberFilterItem("IDEntrada", 900510)).Select("IDDeposito = 'D005E' AND Cantidad = 1250")(0)
             Dim vino As DataRow = New BdgVino().SelOnPrimaryKey(dep("IDVino")).Rows(0)
             Assert.AreEqual("V001-ART", vino("IDArticulo"))
-            Assert.AreEqual(1250, CDbl(New BdgDepositoVino().SelOnPrimaryKey("D005B", dep("IDVino")).Rows(0)("Cantidad")))
+            Assert.AreEqual(1250, CDbl(New BdgDepositoVino().SelOnPrimaryKey("D005E", dep("IDVino")).Rows(0)("Cantidad")))
         Finally
             Pantallas.Cerrar()
             Environment.SetEnvironmentVariable("JH_COMMBASE_PORTFILE", Nothing)

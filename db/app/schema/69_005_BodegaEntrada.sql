@@ -97,7 +97,7 @@ LEFT JOIN "tbBdgFinca" f ON f."IDFinca" = e."IDFinca"
 LEFT JOIN "tbBdgVariedad" v ON v."IDVariedad" = e."IDVariedad";
 
 CREATE OR REPLACE VIEW "frmBdgEntradaAnalisis" AS
-SELECT a.*, v."DescVariable", v."Abreviatura", av."Minimo", av."Maximo", v."UdMedida" AS "DescUdMedida"
+SELECT a.*, v."DescVariable", v."Abreviatura", av."Minimo", av."Maximo", v."UdMedida" AS "DescUdMedida", v."TipoVariable", v."Lista"
 FROM "tbBdgEntradaAnalisis" a
 LEFT JOIN "tbBdgVariable" v ON v."IDVariable" = a."IDVariable"
 LEFT JOIN "tbBdgAnalisisVariable" av ON av."IDAnalisis" = a."IDAnalisis" AND av."IDVariable" = a."IDVariable";
@@ -113,7 +113,8 @@ LEFT JOIN "tbBdgEntrada" e ON e."IDEntrada" = l."IDEntrada"
 LEFT JOIN "tbBdgCartillistaVendimia" cv ON cv."IDCartillista" = l."IDCartillista" AND cv."Vendimia" = e."Vendimia";
 CREATE OR REPLACE VIEW "frmBdgEntradaFacturacion" AS SELECT * FROM "tbBdgEntradaFacturacion";
 CREATE OR REPLACE VIEW "FrmBdgEntradaDeposito" AS
-SELECT l.*, a."DescArticulo" FROM "tbBdgEntradaDeposito" l LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
+SELECT l.*, a."DescArticulo", d."Ocupacion", d."Capacidad", d."CapacidadKg" FROM "tbBdgEntradaDeposito" l
+LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo" LEFT JOIN "tbBdgDeposito" d ON d."IDDeposito" = l."IDDeposito";
 
 -- What each grower declared in the intakes of each harvest (the cards' declared weights).
 CREATE OR REPLACE VIEW "vBdgEntradaCartillistaVendimia" AS
