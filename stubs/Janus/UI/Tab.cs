@@ -149,6 +149,8 @@ namespace Janus.Windows.UI.Tab
                     }
                     ResumeLayout();
                     if (sel != null && want.Contains(sel)) base.SelectedTab = sel;
+                    // A page moved into the selected place is shown (Mono's TabPage.Visible setter does nothing).
+                    if (base.SelectedTab != null) base.SelectedTab.Show();
                 }
                 ParkHiddenPages();
             }
