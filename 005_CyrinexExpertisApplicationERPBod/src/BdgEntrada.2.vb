@@ -246,7 +246,7 @@ Partial Public Class BdgEntrada
             ' Single quotes are doubled so a provider code containing one stays inside the string
             ' literal. Exactly one match fills the cartillista, while none or several clear it. A
             ' Nothing result leaves it unchanged.
-            dt = New BdgCartillista().Filter("IdCartillista", "IdProveedor ='" & Replace(FwiIdProveedor.Text, "'", "''") & "'", Nothing)
+            dt = New Cyrinex.Expertis.Business.Bodega.BdgCartillista().Filter("IdCartillista", "IdProveedor ='" & Replace(FwiIdProveedor.Text, "'", "''") & "'", Nothing)
             If Not dt Is Nothing Then
                 If dt.Rows.Count = 1 Then
                     fwiIDCartillista.Text = dt.Rows(0)("IdCartillista")

@@ -130,11 +130,11 @@ Partial Public Class BdgOrigenVino
 
                 ' The lookup gets the chosen analysis with empty or minimum defaults for the other
                 ' criteria. The wine is set on the next line.
-                Dim stgAnalisis As New BdgVinoAnalisis.StGetAnalisisTraza(cbxAnalisis.Value, New Filter, "", "", True, Date.MinValue, Date.MinValue, "", -1, "", "", "", "", "", "", "")
+                Dim stgAnalisis As New Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.StGetAnalisisTraza(cbxAnalisis.Value, New Filter, "", "", True, Date.MinValue, Date.MinValue, "", -1, "", "", "", "", "", "", "")
 
                 stgAnalisis.IDVino = mIDVino
                 ' Poblamos el grid
-                Dim dtRes As DataTable = ExpertisApp.ExecuteTask(Of BdgVinoAnalisis.StGetAnalisisTraza, DataTable)(AddressOf BdgVinoAnalisis.getAnalisisTrazabilidad, stgAnalisis)
+                Dim dtRes As DataTable = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.StGetAnalisisTraza, DataTable)(AddressOf Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.getAnalisisTrazabilidad, stgAnalisis)
 
                 If Not dtRes Is Nothing AndAlso dtRes.Rows.Count > 0 Then
                     ' Only the first result row is used. Appending String.Empty turns DBNull into

@@ -81,7 +81,7 @@ Public Class frmNuevoAnalisis
 
     Protected Overridable Sub frmNuevoAnalisis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not Me.DesignMode Then
-            Dim mdt As DataTable = New BdgVinoAnalisis().AddNewForm
+            Dim mdt As DataTable = New Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis().AddNewForm
             ' Seeds the current data with the defaults of a new analysis record so the bound
             ' controls have a row.
             Me.CurrentData.ImportRow(mdt.Rows(0))
@@ -102,9 +102,9 @@ Public Class frmNuevoAnalisis
             ExpertisApp.GenerateMessage(strMessage, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Else
             ' Appending String.Empty turns a null counter into an empty string.
-            Dim datos As New BdgVinoAnalisis.DataCrearAnalisisVino(Me.clbFechaAnalisis.Value, Me.AdvIDAnalisis.Value, Nothing, Me.mIDVino, Me.AdvIDContador.Value & String.Empty)
+            Dim datos As New Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.DataCrearAnalisisVino(Me.clbFechaAnalisis.Value, Me.AdvIDAnalisis.Value, Nothing, Me.mIDVino, Me.AdvIDContador.Value & String.Empty)
 
-            Dim resultado As BdgVinoAnalisis.DataCrearAnalisisVinoResult = ExpertisApp.ExecuteTask(Of BdgVinoAnalisis.DataCrearAnalisisVino, BdgVinoAnalisis.DataCrearAnalisisVinoResult)(AddressOf BdgVinoAnalisis.CrearAnalisisVino, datos)
+            Dim resultado As Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.DataCrearAnalisisVinoResult = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.DataCrearAnalisisVino, Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.DataCrearAnalisisVinoResult)(AddressOf Cyrinex.Expertis.Business.Bodega.BdgVinoAnalisis.CrearAnalisisVino, datos)
             If Not resultado Is Nothing AndAlso Not resultado.IDVinoAnalisis.Equals(Guid.Empty) Then
                 Dim strFormName As String = "BDGVA"
                 ' An open analysis screen is closed first so it reopens filtered on the new

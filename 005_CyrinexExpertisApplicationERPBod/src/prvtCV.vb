@@ -127,13 +127,14 @@ Partial Public Class prvtCV : Inherits System.Windows.Forms.UserControl : Implem
             txtDispB.ForeColor = Color.FromArgb(&H80000012) 'Negro
         End If
 
-        ' Total column: each total is the sum of the red and white boxes of its row.
-        txtHaTot.Value = txtHaT.Value + txtHaB.Value
-        txtMaxTot.Value = txtMaxT.Value + txtMaxB.Value
-        txtDclrdTot.Value = txtDclrdT.Value + txtDclrdB.Value
-        txtEntrgdTot.Value = txtEntrgdT.Value + txtEntrgdB.Value
-        txtExtTot.Value = txtExtT.Value + txtExtB.Value
-        txtDispTot.Value = txtDispT.Value + txtDispB.Value
+        ' Total column: each total is the sum of the red and white boxes of its row (an empty box, one not
+        ' bound yet, counts as 0).
+        txtHaTot.Value = Nz(txtHaT.Value, 0) + Nz(txtHaB.Value, 0)
+        txtMaxTot.Value = Nz(txtMaxT.Value, 0) + Nz(txtMaxB.Value, 0)
+        txtDclrdTot.Value = Nz(txtDclrdT.Value, 0) + Nz(txtDclrdB.Value, 0)
+        txtEntrgdTot.Value = Nz(txtEntrgdT.Value, 0) + Nz(txtEntrgdB.Value, 0)
+        txtExtTot.Value = Nz(txtExtT.Value, 0) + Nz(txtExtB.Value, 0)
+        txtDispTot.Value = Nz(txtDispT.Value, 0) + Nz(txtDispB.Value, 0)
 
     End Sub
 

@@ -195,4 +195,7 @@ Public Enum RecordsState
     ' The vineyards' diagram (005): a record shown with no pending change (rstNormal), being edited (rstEditing).
     rstNormal = Saved
     rstEditing = Modified
+    ' The wines' analyses (005): a record being edited (DataModifing) and a new one (NewModifing).
+    DataModifing = Modified
+    NewModifing = [New]
 End Enum
