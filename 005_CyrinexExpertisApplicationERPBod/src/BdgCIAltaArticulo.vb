@@ -159,12 +159,12 @@ Public Class BdgCIAltaArticulo
             If Length(AdvCodifAnada.Value) > 0 Then
                 If ExpertisApp.GenerateMessage("¿Desear lanzar el proceso de copiado de Añada con los datos actuales?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     'Pedimos las carácteristicas que hay que copiar
-                    Dim OpFiltro As New Application.ERP.GlobalActions.FrmCopiaArticulo
+                    Dim OpFiltro As New Application.ERP.Articulos.FrmCopiaArticulo
                     OpFiltro.CopiaCaract = True
                     ' If the options dialog is cancelled, nothing is copied and the checks are
                     ' kept.
                     If OpFiltro.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        Dim OpcionesCopia As Business.Negocio.Articulo.DataCopiar = OpFiltro.DatosACopiar
+                        Dim OpcionesCopia As Business.Negocio.Articulo.InfoCopiaArticulo = OpFiltro.DatosACopiar
 
                         Me.Cursor = Cursors.WaitCursor
                         Dim Msg As String = "Procesando copiado de añada, el proceso tardará unos minutos."
@@ -208,8 +208,8 @@ Public Class BdgCIAltaArticulo
         Return MIDElem = Elem.IDArticuloOrigen
     End Function
 
-    Private Delegate Function LanzarCopiarAnada(ByVal DtChecks As DataTable, ByVal OpcionesCopia As Business.Negocio.Articulo.DataCopiar) As Business.General.LogProcess
-    Private Function CopiarAnada(ByVal DtChecks As DataTable, ByVal OpcionesCopia As Business.Negocio.Articulo.DataCopiar) As Business.General.LogProcess
+    Private Delegate Function LanzarCopiarAnada(ByVal DtChecks As DataTable, ByVal OpcionesCopia As Business.Negocio.Articulo.InfoCopiaArticulo) As Business.General.LogProcess
+    Private Function CopiarAnada(ByVal DtChecks As DataTable, ByVal OpcionesCopia As Business.Negocio.Articulo.InfoCopiaArticulo) As Business.General.LogProcess
         Dim DrGrid() As DataRow
         Dim ListAnadasDestino As New List(Of DataCopiarAnada)
         Dim DatCopiarAnada As DataCopiarAnada

@@ -699,6 +699,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AlbaranVentaAlquiler
         ProgramaVenta
         Articulo
+        ' The vintages' article copy (005) logs the articles it makes under this kind, which names none above.
+        PedidoClienteWBC
         ' The EDI integration's (208) names of the sales programmes it creates.
         Programa = ProgramaVenta
         Programa_Venta = ProgramaVenta

@@ -257,6 +257,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Sin_Valor = NoInicializado
         ' ... and the winery's wine cost queries' (120: the active filter left off).
         SinValor = NoInicializado : NotSelected = NoInicializado
+        ' ... and the vintages' article copy query's (005: the Correcto/Existe filters left off).
+        enumBooleanNone = NoInicializado
         ' ... and the sales statistics' (142: no filter).
         Null = NoInicializado : NotSet = NoInicializado
         ' ... and the customers' risk and block query's (115: no filter).
