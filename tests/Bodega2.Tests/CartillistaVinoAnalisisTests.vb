@@ -47,6 +47,33 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>T25's colour (a list variable) is picked from its values' drop-down, which the screen sets up as the edit begins, and saved.</summary>
+    <Test()> Public Sub VinoAnalisisValorDeVariableListaSeEligeDeSuLista()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGVA"), SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {AnalisisT25}))
+            Dim valores As Grid = Pantallas.Control(Of Grid)(form, "grdVariables")
+            valores.Row = Pantallas.Fila(valores, "IDVariable", "B005COL")
+            valores.CurrentColumn = valores.RootTable.Columns("Valor")
+            Dim dgv As DataGridView = valores.Controls.OfType(Of DataGridView)().First()
+            dgv.BeginEdit(True)
+            Application.DoEvents()
+            Dim lista As System.Windows.Forms.ComboBox = TryCast(dgv.EditingControl, System.Windows.Forms.ComboBox)
+            Assert.IsNotNull(lista, "the value's drop-down did not open")
+            lista.SelectedIndex = lista.FindStringExact("Granate")
+            dgv.NotifyCurrentCellDirty(True)
+            valores.UpdateData()
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Granate", New BdgVinoVariable().Filter(New GuidFilterItem("IDVinoAnalisis", AnalisisT25)).Rows(0)("Valor"))
+        Finally
+            Pantallas.Cerrar()
+            Dim bv As New BdgVinoVariable
+            Dim dt As DataTable = bv.Filter(New GuidFilterItem("IDVinoAnalisis", AnalisisT25))
+            dt.Rows(0)("Valor") = "Rubí"
+            bv.Update(dt)
+        End Try
+    End Sub
+
 End Class
 
 Partial Public Class BodegaMaestrosTests

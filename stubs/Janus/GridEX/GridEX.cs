@@ -35,6 +35,7 @@ namespace Janus.Windows.GridEX
         object editInitialValue;
         object pendingValue; bool hasPendingValue, cancelledValue;
         bool inCellEdit;
+        bool inBeginEdit, rebuildAfterBeginEdit, beginEditAgain;
         int editedRowIndex = -1;
         bool rowDirty;
         bool addingRow;
@@ -349,6 +350,7 @@ namespace Janus.Windows.GridEX
         {
             if (t != rootTable) return;
             if (updating > 0 || initializing) { structureDirty = true; return; }
+            if ((structural || c == null || c.dgvColumn == null) && inBeginEdit) { rebuildAfterBeginEdit = true; return; }
             if (structural || c == null || c.dgvColumn == null) RebuildColumns();
             else ApplyColumnProperties(c);
             totals.Invalidate();
@@ -1318,9 +1320,32 @@ namespace Janus.Windows.GridEX
             if (c == null) return;
             if (c.ActAsSelector) return;
             object value = e.RowIndex < bs.Count ? GetItemValue(bs[e.RowIndex], c) : null;
-            var ee = new EditingCellEventArgs(c, value);
-            OnEditingCell(ee);
-            if (ee.Cancel) { e.Cancel = true; return; }
+            if (beginEditAgain) beginEditAgain = false; // EditingCell already ran for this edit
+            else
+            {
+                var ee = new EditingCellEventArgs(c, value);
+                inBeginEdit = true; rebuildAfterBeginEdit = false;
+                try { OnEditingCell(ee); } finally { inBeginEdit = false; }
+                if (ee.Cancel) { e.Cancel = true; return; }
+                if (rebuildAfterBeginEdit)
+                {
+                    // the handler changed the column's kind for this cell: the DataGridView can't rebuild
+                    // its columns while it begins an edit, so rebuild once it is done and begin again
+                    e.Cancel = true;
+                    int row = e.RowIndex; string key = c.Key;
+                    BeginInvoke((MethodInvoker)(() =>
+                    {
+                        dgv.Visible = false; // Mono's grid paints half-built columns while it is shown
+                        try { RebuildColumns(); } finally { dgv.Visible = true; }
+                        var nc = rootTable.Columns[key];
+                        if (nc == null || nc.dgvColumn == null || !nc.dgvColumn.Visible || row >= dgv.Rows.Count) return;
+                        dgv.CurrentCell = dgv.Rows[row].Cells[nc.dgvColumn.Index];
+                        beginEditAgain = true;
+                        if (!dgv.BeginEdit(true)) beginEditAgain = false;
+                    }));
+                    return;
+                }
+            }
             inCellEdit = true;
             editInitialValue = value;
             hasPendingValue = false; cancelledValue = false;
