@@ -61,7 +61,7 @@ Public Class BdgCIVinoMOD
 
     Private Sub BdgCIVinoMOD_QueryExecuting(ByVal sender As Object, ByRef e As Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
 
-        e.Filter.Add("NOperacion", FilterOperator.Equal, Me.AdvNOperacion.Text, FilterType.Numeric)
+        e.Filter.Add("NOperacion", FilterOperator.Equal, Me.AdvNOperacion.Text, FilterType.String)
         ' A date bound is added only when that box has a value, so either end of the range can be
         ' left open.
         If Length(Me.clbFechadesde.Value) > 0 Then
@@ -71,18 +71,18 @@ Public Class BdgCIVinoMOD
         If Length(Me.clbFechaHasta.Value) > 0 Then
             e.Filter.Add("FechaOperacion", FilterOperator.LessThan, Me.clbFechaHasta.Value, FilterType.Date)
         End If
-        e.Filter.Add("TipoOperacion", FilterOperator.Equal, Me.AdvTipoOperacion.Text, FilterType.Numeric)
-        e.Filter.Add("Articulo", FilterOperator.Equal, Me.AdvArticulo.Text, FilterType.Numeric)
-        e.Filter.Add("Lote", FilterOperator.Equal, Me.txtLote.Text, FilterType.Numeric)
-        e.Filter.Add("Tipo", FilterOperator.Equal, Me.advIDTipo.Text, FilterType.Numeric)
-        e.Filter.Add("Familia", FilterOperator.Equal, Me.advIDFamilia.Text, FilterType.Numeric)
-        e.Filter.Add("Subfamilia", FilterOperator.Equal, Me.advIDSubfamilia.Text, FilterType.Numeric)
-        e.Filter.Add("Deposito", FilterOperator.Equal, Me.advDeposito.Text, FilterType.Numeric)
+        e.Filter.Add("TipoOperacion", FilterOperator.Equal, Me.AdvTipoOperacion.Text, FilterType.String)
+        e.Filter.Add("Articulo", FilterOperator.Equal, Me.AdvArticulo.Text, FilterType.String)
+        e.Filter.Add("Lote", FilterOperator.Equal, Me.txtLote.Text, FilterType.String)
+        e.Filter.Add("Tipo", FilterOperator.Equal, Me.advIDTipo.Text, FilterType.String)
+        e.Filter.Add("Familia", FilterOperator.Equal, Me.advIDFamilia.Text, FilterType.String)
+        e.Filter.Add("Subfamilia", FilterOperator.Equal, Me.advIDSubfamilia.Text, FilterType.String)
+        e.Filter.Add("Deposito", FilterOperator.Equal, Me.advDeposito.Text, FilterType.String)
         e.Filter.Add("TipoDeposito", FilterOperator.Equal, Me.cbxTipoDep.Value, FilterType.String)
-        e.Filter.Add("Operario", FilterOperator.Equal, Me.AdvOperario.Text, FilterType.Numeric)
-        e.Filter.Add("Categoria", FilterOperator.Equal, Me.AdvCategoria.Text, FilterType.Numeric)
-        e.Filter.Add("Oficio", FilterOperator.Equal, Me.AdvOficio.Text, FilterType.Numeric)
-        e.Filter.Add("Hora", FilterOperator.Equal, Me.AdvHora.Text, FilterType.Numeric)
+        e.Filter.Add("Operario", FilterOperator.Equal, Me.AdvOperario.Text, FilterType.String)
+        e.Filter.Add("Categoria", FilterOperator.Equal, Me.AdvCategoria.Text, FilterType.String)
+        e.Filter.Add("Oficio", FilterOperator.Equal, Me.AdvOficio.Text, FilterType.String)
+        e.Filter.Add("Hora", FilterOperator.Equal, Me.AdvHora.Text, FilterType.String)
 
     End Sub
 

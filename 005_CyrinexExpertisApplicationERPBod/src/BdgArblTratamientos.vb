@@ -143,7 +143,7 @@ Public Class BdgArblTratamientos
                                                                                      , Me.AdvIDTipoVino.Text, AdvIDFamiliaVino.Text, Me.AdvIDSubFamiliaVino.Text _
                                                                                      , Me.txtLoteVino.Text _
                                                                                      , Me.AdvIDMaterial.Text, Me.txtLoteMaterial.Text _
-                                                                                     , CInt(Me.AdvEntrada.Value) _
+                                                                                     , CInt(Nz(Me.AdvEntrada.Value, 0)) _
                                                                                      , IDTipoDep1)
 
 
@@ -153,7 +153,7 @@ Public Class BdgArblTratamientos
 
             For Each idvino In Lstidvino
 
-                objStGetArbolTratamientoExpl = New BdgVino.StGetArbolTratamientoExpl(idvino, CInt(Me.ntxPrctjInf.Value), CInt(Me.ntxLitrosHst.Value), Fecha1)
+                objStGetArbolTratamientoExpl = New BdgVino.StGetArbolTratamientoExpl(idvino, CInt(Nz(Me.ntxPrctjInf.Value, 0)), CInt(Nz(Me.ntxLitrosHst.Value, 0)), Fecha1)
 
                 dsArbol = ExpertisApp.ExecuteTask(Of BdgVino.StGetArbolTratamientoExpl, DataSet)(AddressOf BdgVino.GetArbolTratamientosExpl, objStGetArbolTratamientoExpl)
 
@@ -212,18 +212,18 @@ Public Class BdgArblTratamientos
                 IDDepConOrigen = CType(rowVino("IDDeposito"), String)
 
                 Origen = rowVino("Origen")
-                If Origen = BdgOrigenVino.Entrada Then
+                If Origen = Business.Bodega.BdgOrigenVino.Manual Then
                     Dim TipoDep As Object = rowVino("TipoDeposito")
-                    If TipoDep = TipoDeposito.Entrada Or _
-                       TipoDep = TipoDeposito.Temporada Or _
-                       TipoDep = TipoDeposito.Gran_Temporada Then
+                    If TipoDep = TipoDeposito.Deposito Or _
+                       TipoDep = TipoDeposito.Barrica Or _
+                       TipoDep = TipoDeposito.Botellero Then
                         nIndexImagen = 0
-                    ElseIf TipoDep = TipoDeposito.Acabados Then
+                    ElseIf TipoDep = TipoDeposito.Jaulon Then
                         nIndexImagen = 2
                     End If
-                ElseIf Origen = BdgOrigenVino.Mezcla Then
+                ElseIf Origen = Business.Bodega.BdgOrigenVino.Uva Then
                     nIndexImagen = 1
-                ElseIf Origen = BdgOrigenVino.Elaboracion Then
+                ElseIf Origen = Business.Bodega.BdgOrigenVino.Ofs Then
                     nIndexImagen = 3
                 End If
 

@@ -114,7 +114,7 @@ Public Class BdgCIAnalisiEntradaUvaDetallada
     End Sub
 
     Private Sub CargarComboBoxs()
-        Dim bus As New BdgAnalisis
+        Dim bus As New Business.Bodega.BdgAnalisis
         Dim dtAnalisis As DataTable = bus.Filter
 
         If Not dtAnalisis Is Nothing AndAlso dtAnalisis.Rows.Count > 0 Then
@@ -238,30 +238,30 @@ Public Class BdgCIAnalisiEntradaUvaDetallada
                         Length(AdvIdVariable4.Value) > 0 Then
                     If Length(AdvIdVariable1.Value) > 0 Then
                         If Length(txtValorVariableDesde1.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable1.Value & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde1.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable1.Value) & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde1.Value))
                         If Length(txtValorVariableHasta1.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable1.Value & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta1.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable1.Value) & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta1.Value))
                     End If
 
                     If Length(AdvIdVariable2.Value) > 0 Then
                         If Length(txtValorVariableDesde2.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable2.Value & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde2.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable2.Value) & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde2.Value))
                         If Length(txtValorVariableHasta2.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable2.Value & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta2.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable2.Value) & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta2.Value))
                     End If
 
                     If Length(AdvIdVariable3.Value) > 0 Then
                         If Length(txtValorVariableDesde3.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable3.Value & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde3.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable3.Value) & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde3.Value))
                         If Length(txtValorVariableHasta3.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable3.Value & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta3.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable3.Value) & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta3.Value))
                     End If
 
                     If Length(AdvIdVariable4.Value) > 0 Then
                         If Length(txtValorVariableDesde4.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable4.Value & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde4.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable4.Value) & "_N", FilterOperator.GreaterThanOrEqual, txtValorVariableDesde4.Value))
                         If Length(txtValorVariableHasta4.Value) > 0 Then _
-                            flt.Add(New NumberFilterItem(AdvIdVariable4.Value & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta4.Value))
+                            flt.Add(New NumberFilterItem(CStr(AdvIdVariable4.Value) & "_N", FilterOperator.LessThanOrEqual, txtValorVariableHasta4.Value))
                     End If
 
                     dvResult.RowFilter = flt.Compose(New AdoFilterComposer)

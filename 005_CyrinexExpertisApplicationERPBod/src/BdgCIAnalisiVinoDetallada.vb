@@ -82,7 +82,7 @@ Public Class BdgCIAnalisiVinoDetallada
         ' analyses.
         cbxUltimoAna.Value = 1
 
-        Dim analisis As New BdgAnalisis
+        Dim analisis As New Business.Bodega.BdgAnalisis
         Dim dt As DataTable = analisis.Filter()
 
         '3ª. Analisis si existen
@@ -194,7 +194,7 @@ Public Class BdgCIAnalisiVinoDetallada
             ' survive a re-query with the same template.
             If Not Cargando Then layout = Grid.GetLayout()
             Grid.DataSource = Nothing
-            Dim analisis As New BdgVinoAnalisis
+            Dim analisis As New Business.Bodega.BdgVinoAnalisis
 
             If Length(cbxAnalisis.Text) > 0 Then
                 '' Eliminamos las columnas anteriores
@@ -203,9 +203,9 @@ Public Class BdgCIAnalisiVinoDetallada
                         If Grid.Columns.Contains(col.ColumnName) Then Grid.Columns.Remove(Grid.Columns(col.ColumnName))
                     Next
                 End If
-                Dim param As New BdgVinoAnalisis.StGetAnalisis(cbxAnalisis.Text, e.Filter.InnerFilter, False, False)
+                Dim param As New Business.Bodega.BdgVinoAnalisis.StGetAnalisis(cbxAnalisis.Text, e.Filter.InnerFilter, False, False)
 
-                dtResult = ExpertisApp.ExecuteTask(Of BdgVinoAnalisis.StGetAnalisis, DataTable)(AddressOf BdgVinoAnalisis.GetAnalisis, param)
+                dtResult = ExpertisApp.ExecuteTask(Of Business.Bodega.BdgVinoAnalisis.StGetAnalisis, DataTable)(AddressOf Business.Bodega.BdgVinoAnalisis.GetAnalisis, param)
 
                 ' On an empty result the grid stays unbound and ConfiguracionGrid is not run.
                 If Not dtResult Is Nothing AndAlso dtResult.Rows.Count > 0 AndAlso dtResult.Columns.Count > 0 Then

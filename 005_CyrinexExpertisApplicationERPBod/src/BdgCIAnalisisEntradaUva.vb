@@ -41,11 +41,11 @@ Public Class BdgCIAnalisisEntradaUva
     e.Filter.Add("IDMunicipio", FilterOperator.Equal, Me.advIDMunicipio.Text, FilterType.Guid)
 
     ' A zero bound means no bound, so a range cannot start or end exactly at 0.
-    If Me.txtValorDesde.Value <> 0 Then
+    If [Global].Nz(Me.txtValorDesde.Value, 0) <> 0 Then
       e.Filter.Add("ValorNumerico", FilterOperator.GreaterThanOrEqual, Me.txtValorDesde.Value, FilterType.Numeric)
     End If
 
-    If Me.txtValorHasta.Value <> 0 Then
+    If [Global].Nz(Me.txtValorHasta.Value, 0) <> 0 Then
       e.Filter.Add("ValorNumerico", FilterOperator.LessThanOrEqual, Me.txtValorHasta.Value, FilterType.Numeric)
     End If
   End Sub

@@ -25,7 +25,7 @@ Public Class BdgCICosteEntradaUva
         mstrIDMercado = New BdgParametro().Mercado()
         ' The harvest filter starts on the latest harvest, so the first query is limited to that
         ' harvest.
-        Me.fwiVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+        Me.fwiVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
         ' This screen saves only through its actions, so the OK and Cancel commands are hidden.
         Me.UiCommandManager1.Commands("OK").Visible = Janus.Windows.UI.InheritableBoolean.False
         Me.UiCommandManager1.Commands("Cancel").Visible = Janus.Windows.UI.InheritableBoolean.False
@@ -52,7 +52,7 @@ Public Class BdgCICosteEntradaUva
             e.Filter.Add("CFinca", FilterOperator.Equal, Me.FwiIDFinca.Value)
         End If
         e.Filter.Add("TipoVariedad", FilterOperator.Equal, Me.fwiTipoVariedad.Value, FilterType.Boolean)
-        e.Filter.Add("Vendimia", FilterOperator.Equal, Me.fwiVendimia.Value, FilterType.Boolean)
+        e.Filter.Add("Vendimia", FilterOperator.Equal, Me.fwiVendimia.Value, FilterType.Numeric)
         e.Filter.Add("IdBodega", FilterOperator.Equal, Me.FwiIdBodega.Value, FilterType.Number)
         e.Filter.Add("TipoCartillista", FilterOperator.Equal, Me.CmbTipoCartillista.Value, FilterType.Boolean)
 
@@ -142,10 +142,10 @@ Public Class BdgCICosteEntradaUva
                 dbCoste = frm.Coste
 
                 Me.Cursor = Cursors.WaitCursor
-                Dim clsEntrada As New BdgEntrada
+                Dim clsEntrada As New Business.Bodega.BdgEntrada
 
-                Dim pst As New BdgEntrada.StTratarEntradaUvaAuto(dt, dbCoste)
-                ExpertisApp.ExecuteTask(Of BdgEntrada.StTratarEntradaUvaAuto)(AddressOf BdgEntrada.TratarEntradaUvaAutomatica, pst)
+                Dim pst As New Business.Bodega.BdgEntrada.StTratarEntradaUvaAuto(dt, dbCoste)
+                ExpertisApp.ExecuteTask(Of Business.Bodega.BdgEntrada.StTratarEntradaUvaAuto)(AddressOf Business.Bodega.BdgEntrada.TratarEntradaUvaAutomatica, pst)
 
                 ' The business task has already run by this point; this count only chooses which
                 ' message to show. It counts checked rows whose CosteKgUvaCalculada is true, the
@@ -174,8 +174,8 @@ Public Class BdgCICosteEntradaUva
             Dim dt As DataTable = Me.Grid.CheckedRecords
             If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
                 Me.Cursor = Cursors.WaitCursor
-                Dim clsEntrada As New BdgEntrada
-                ExpertisApp.ExecuteTask(Of DataTable)(AddressOf BdgEntrada.TratarEntradaUvaManual, dt)
+                Dim clsEntrada As New Business.Bodega.BdgEntrada
+                ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Business.Bodega.BdgEntrada.TratarEntradaUvaManual, dt)
                 Dim drCalculada() As DataRow = dt.Select("CosteKgUvaCalculada = 'True'")
                 Me.Cursor = Cursors.Default
                 If drCalculada.Length > 0 Then
@@ -193,8 +193,8 @@ Public Class BdgCICosteEntradaUva
         Dim dt As DataTable = Me.Grid.CheckedRecords
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             Me.Cursor = Cursors.WaitCursor
-            Dim clsEntrada As New BdgEntrada
-            ExpertisApp.ExecuteTask(Of DataTable)(AddressOf BdgEntrada.TratarEntradaUvaManualEntradasCalculadas, dt)
+            Dim clsEntrada As New Business.Bodega.BdgEntrada
+            ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Business.Bodega.BdgEntrada.TratarEntradaUvaManualEntradasCalculadas, dt)
             ' This is the reverse of the manual and automatic actions. Here the rows reported as
             ' not updated are the ones whose CosteKgUvaCalculada is false, since this action only
             ' handles calculated entries.
@@ -213,8 +213,8 @@ Public Class BdgCICosteEntradaUva
         Dim dt As DataTable = Me.Grid.CheckedRecords
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
             Me.Cursor = Cursors.WaitCursor
-            Dim clsEntrada As New BdgEntrada
-            ExpertisApp.ExecuteTask(Of DataTable)(AddressOf BdgEntrada.TratarEntradaUvaDeshacerManualEntradasCalculadas, dt)
+            Dim clsEntrada As New Business.Bodega.BdgEntrada
+            ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Business.Bodega.BdgEntrada.TratarEntradaUvaDeshacerManualEntradasCalculadas, dt)
             ' Same rule as the manual change of calculated entries. Only rows with
             ' CosteKgUvaCalculada true are handled, and the false ones are reported as skipped.
             Dim drCalculada() As DataRow = dt.Select("CosteKgUvaCalculada = 'False'")

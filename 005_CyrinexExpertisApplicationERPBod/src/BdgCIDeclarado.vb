@@ -49,7 +49,7 @@ Public Class BdgCIDeclarado
 
     Protected Overridable Sub LoadDefaultValuesInit()
         ' The harvest year defaults to the latest one.
-        Me.cbxVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, Nothing)
+        Me.cbxVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, Nothing)
 
     End Sub
 

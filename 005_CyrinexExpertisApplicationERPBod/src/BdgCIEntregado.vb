@@ -58,11 +58,11 @@ Public Class BdgCIEntregado
     End Sub
 
     Private Sub BdgCIEntregado_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim objParams As New Lornezo.Business.Bodega.BdgParametro
+        Dim objParams As New Business.Bodega.BdgParametro
         ' Read on load so the supplier search filter has the market before any search runs.
         mstrIDMercado = objParams.Mercado
         ' Defaults the harvest filter to the latest harvest.
-        fwiVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Lornezo.Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
+        fwiVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
         ' Botones de dirección directa entre formularios
         Me.Grid.Actions.Add("Ver Cartillista", AddressOf Me.VerCartillista)
 

@@ -43,7 +43,7 @@ Public Class BdgCIGestionVendimia
         mstrIDMercado = (New BdgParametro).Mercado
         ' Starts on the latest harvest year. Both the grid query and the report filter on this
         ' value.
-        fwiVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, New Object)
+        fwiVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object)
 
         LoadGridActions()
         LoadEnums()

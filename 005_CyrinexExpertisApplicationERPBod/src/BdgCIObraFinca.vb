@@ -64,7 +64,7 @@ Public Class BdgCIObraFinca
         If Not IsNothing(dtInputs) AndAlso dtInputs.Rows.Count > 0 Then
 
             Me.Cursor = Cursors.WaitCursor
-            ExpertisApp.ExecuteTask(Of DataTable)(AddressOf BdgEntrada.AccioncalcularCosteKgMasivo, dtInputs)
+            ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Business.Bodega.BdgEntrada.AccioncalcularCosteKgMasivo, dtInputs)
             Me.Cursor = Cursors.Default
 
             ExpertisApp.GenerateMessage("Proceso finalizado correctamente.")

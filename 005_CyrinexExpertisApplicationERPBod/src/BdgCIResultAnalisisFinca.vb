@@ -75,10 +75,10 @@ Public Class BdgCIResultAnalisisFinca
         e.Filter.Add("IdVariable", FilterOperator.Equal, Me.AdvIdVariable.Text, FilterType.String)
         ' A bound of exactly 0 is never applied. A range starting or ending at zero cannot be
         ' filtered on that end.
-        If Me.NTxtValorDesde.Value <> 0 Then
+        If [Global].Nz(Me.NTxtValorDesde.Value, 0) <> 0 Then
             e.Filter.Add("ValorNumerico", FilterOperator.MoreThanOrEqual, Me.NTxtValorDesde.Value, FilterType.Numeric)
         End If
-        If Me.NTxtValorHasta.Value <> 0 Then
+        If [Global].Nz(Me.NTxtValorHasta.Value, 0) <> 0 Then
             e.Filter.Add("ValorNumerico", FilterOperator.LessThanOrEqual, Me.NTxtValorHasta.Value, FilterType.Numeric)
         End If
 

@@ -44,7 +44,7 @@ Public Class BdgCIResultAnalisisFincaDetallada
     End Sub
 
     Private Sub CargarComboBoxs()
-        Dim oBusiness As Cyrinex.Expertis.Business.Bodega.BdgAnalisis = New BdgAnalisis
+        Dim oBusiness As Cyrinex.Expertis.Business.Bodega.BdgAnalisis = New Cyrinex.Expertis.Business.Bodega.BdgAnalisis
         Dim dtAna As DataTable = oBusiness.Filter
         Dim rowsAnalisis As DataRow()
         Dim f As Engine.Filter

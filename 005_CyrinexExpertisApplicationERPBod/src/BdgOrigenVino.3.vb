@@ -356,7 +356,7 @@ Partial Public Class BdgOrigenVino
         Dim da As New DataAparienciaNodo
         da.Texto = "Operación: "
         Select Case vinoExpl.Origen
-            Case OrigenTrazaVino.Manual
+            Case Business.Bodega.BdgOrigenVino.Manual
                 ' Manual entries with any other deposit type keep the IndexImagen that
                 ' DataAparienciaNodo starts with.
                 Select Case CType(vinoExpl.TipoDeposito, TipoDeposito)
@@ -365,11 +365,11 @@ Partial Public Class BdgOrigenVino
                     Case TipoDeposito.Jaulon
                         da.IndexImagen = 2
                 End Select
-            Case OrigenTrazaVino.Uva
+            Case Business.Bodega.BdgOrigenVino.Uva
                 da.IndexImagen = 1
-            Case OrigenTrazaVino.Ofs
+            Case Business.Bodega.BdgOrigenVino.Ofs
                 da.IndexImagen = 3
-            Case OrigenTrazaVino.AV
+            Case Business.Bodega.BdgOrigenVino.AV
                 da.IndexImagen = 21
                 da.Texto = "AV: "
         End Select

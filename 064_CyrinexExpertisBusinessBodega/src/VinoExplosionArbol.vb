@@ -1,5 +1,5 @@
 ''' <summary>How a wine of the origin tree came to be: by hand (an operation), from grapes, from a work order or a sales note.</summary>
-Public Enum OrigenTrazaVino
+Public Enum BdgOrigenVino
     Manual = 0
     Uva = 1
     Ofs = 2

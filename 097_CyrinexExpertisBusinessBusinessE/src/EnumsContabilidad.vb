@@ -261,6 +261,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumBooleanNone = NoInicializado
         ' ... and the sales statistics' (142: no filter).
         Null = NoInicializado : NotSet = NoInicializado
+        ' ... and the harvest management query's (005: the pending filters left off).
+        enumNotSet = NoInicializado
         ' ... and the customers' risk and block query's (115: no filter).
         None = NoInicializado
         Falso = No

@@ -235,6 +235,7 @@ namespace Janus.Windows.GridEX
         public string FormatString { get { return formatString; } set { formatString = value ?? ""; Changed(false); } }
         public string TotalFormatString { get; set; }
         public string DefaultGroupFormatString { get; set; }
+        public FormatMode DefaultGroupFormatMode { get; set; }
         public TextAlignment TextAlignment { get { return textAlignment; } set { textAlignment = value; Changed(false); } }
         public TextAlignment HeaderAlignment { get; set; }
         public TextAlignment TotalRowAlignment { get; set; }
