@@ -711,6 +711,7 @@ namespace Janus.Windows.GridEX
         }
         public GridEXRow[] GetDataRows() { return GetRows(); }
         public int GetRowCount() { return RowCount; }
+        public GridEXRow GetRow(DataRowView dataRowView) { return dataRowView == null ? null : GetRow(dataRowView.Row); }
         public GridEXRow GetRowByPosition(int position) { return GetRow(position); }
 
         /// <summary>Value of a column in the current row.</summary>
