@@ -220,8 +220,8 @@ Partial Public Class BdgCITrazabilidad
             If Len(Me.txtLote.Text) > 0 Then filtro.Add("Lote", Me.txtLote.Text)
             If Len(Me.txtSeriePrecinta.Text) > 0 Then filtro.Add("SeriePrecinta", Me.txtSeriePrecinta.Text)
             If Len(Me.txtPrecinta.Text) > 0 Then
-                filtro.Add("NDesde", FilterOperator.GreaterThanOrEqual, Me.txtPrecinta.Text)
-                filtro.Add("NHasta", FilterOperator.LessThanOrEqual, Me.txtPrecinta.Text)
+                filtro.Add("NDesde", FilterOperator.LessThanOrEqual, Me.txtPrecinta.Text)
+                filtro.Add("NHasta", FilterOperator.GreaterThanOrEqual, Me.txtPrecinta.Text)
             End If
         ElseIf Me.rbFitosanitario.Checked Then
             strQuery = "frmBdgTrazabilidadFitosanitario"

@@ -22,7 +22,7 @@ Public Class BdgTrazabilidadVinoAlbaranLote
         ' Cargamos los paneles OCX que se quieran añadir
         LoadAdicionalPanel()
 
-        Me.cbxTipoOperacion.DataSource = New Business.Bodega.BdgTipoOperacion().Filter(Nothing, Nothing, Nothing)
+        Me.cbxTipoOperacion.DataSource = New Business.Bodega.BdgTipoOperacion().Filter()
     End Sub
 
     Private Sub LoadAdicionalPanel()

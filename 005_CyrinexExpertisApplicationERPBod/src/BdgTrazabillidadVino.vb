@@ -248,7 +248,7 @@ Public Class BdgTrazabillidadVino
 
             ' Visibility uses the running total, so the last row for a wine decides the
             ' result.
-            itemNodo.Visible = (itemNodo.Quantity >= Me.PrcntjTxt.Value)
+            itemNodo.Visible = (itemNodo.Quantity >= Nz(Me.PrcntjTxt.Value, 0))
 
 
             ' The parent must already be in listaNodo, so a parent row has to come before its
@@ -305,7 +305,7 @@ Public Class BdgTrazabillidadVino
     Private Sub BtnRefreshFiltros_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRefreshFiltros.Click
         ' Only the percentage is reapplied here. The operation type is read only in
         ' CalcularRed.
-        Dim pct As Double = Me.PrcntjTxt.Value
+        Dim pct As Double = Nz(Me.PrcntjTxt.Value, 0)
 
         For Each o As Nodo In oos
             o.Visible = (o.Quantity >= pct)

@@ -46,6 +46,15 @@ namespace Cyrinex.Expertis.Engine
 			return filter.Compose(this);
 		}
 
+		/// <summary>
+		/// The expression of one field against a value (005's screens select the rows of a table they hold,
+		/// e.g. a deposit's wines: [IDDeposito] = 'D1').
+		/// </summary>
+		public static string ComposeFilter(string field, FilterOperator filterOperator, object value)
+		{
+			return new AdoFilterComposer().ComposeFilterItem(new FilterItem(field, filterOperator, value));
+		}
+
 		public string ComposeFilterItem(FilterItem filterItem)
 		{
 			if (filterItem.Operator == FilterOperator.BitwiseAnd)

@@ -81,6 +81,8 @@ namespace Cyrinex.Expertis.Engine
         // ... and the files' parameters dialog (034 frmMtoFicheroParametros), whose grid is read on its own.
         Inner = NoRelation,
         // The deposits' screen's wines (005 BdgDeposito), linked to the deposit shown through IDDeposito.
-        Child = ChildMode
+        Child = ChildMode,
+        // ... and the wines' traceability's wines of the deposit shown (005 BdgTrazabillidadVino).
+        R1 = ChildMode
     }
 }

@@ -198,4 +198,6 @@ Public Enum RecordsState
     ' The wines' analyses (005): a record being edited (DataModifing) and a new one (NewModifing).
     DataModifing = Modified
     NewModifing = [New]
+    ' The wines' traceability (005): its records being read (Reading), a state the screen bases here never enter.
+    Reading = 9
 End Enum
