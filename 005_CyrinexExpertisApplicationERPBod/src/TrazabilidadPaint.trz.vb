@@ -32,4 +32,11 @@ Friend Module TrazabilidadPaint
         Return s
     End Function
 
+    ''' <summary>The panel's tooltip shows the node under the mouse (nothing where no node is shown).</summary>
+    Friend Sub MostrarTextoNodo(ByVal nd As Nodo, ByVal tip As System.Windows.Forms.ToolTip, ByVal panel As System.Windows.Forms.Control)
+        Dim texto As String = String.Empty
+        If Not nd Is Nothing AndAlso nd.Visible Then texto = TextoNodo(nd)
+        If tip.GetToolTip(panel) <> texto Then tip.SetToolTip(panel, texto)
+    End Sub
+
 End Module
