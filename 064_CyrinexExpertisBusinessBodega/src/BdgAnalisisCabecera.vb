@@ -28,12 +28,7 @@ Public Class BdgAnalisisCabecera
     ''' </summary>
     <Task()> Public Shared Function GetAnalisis(ByVal data As StGetGAnalisis, ByVal services As ServiceProvider) As DataTable
         Dim dt As DataTable = AdminData.GetData("vBdgAnalisisCabeceraFinca", data.Filtro, Nothing, "Fecha")
-        Dim variables As DataTable = AdminData.GetData("tbBdgAnalisisVariable", New StringFilterItem("IDAnalisis", data.IDAnalisis), Nothing, "Orden")
-        For Each rVar As DataRow In variables.Rows
-            Dim id As String = CStr(rVar("IDVariable"))
-            If Not dt.Columns.Contains(id) Then dt.Columns.Add(id, GetType(String))
-            If Not dt.Columns.Contains(id & "_N") Then dt.Columns.Add(id & "_N", GetType(Double))
-        Next
+        Dim variables As DataTable = BdgAnalisisCabecera.ColumnasPlantilla(dt, data.IDAnalisis)
         If dt.Rows.Count = 0 OrElse variables.Rows.Count = 0 Then Return dt
 
         Dim porCabecera As New Dictionary(Of Guid, DataRow)
@@ -54,5 +49,16 @@ Public Class BdgAnalisisCabecera
         Next
         dt.AcceptChanges()
         Return dt
+    End Function
+    ''' <summary>Adds to the table two columns for each variable of the template (tbBdgAnalisisVariable, in its
+    ''' order): its value as text (IDVariable) and as a number (IDVariable &amp; "_N"); returns the variables.</summary>
+    Friend Shared Function ColumnasPlantilla(ByVal dt As DataTable, ByVal IDAnalisis As String) As DataTable
+        Dim variables As DataTable = AdminData.GetData("tbBdgAnalisisVariable", New StringFilterItem("IDAnalisis", IDAnalisis), Nothing, "Orden")
+        For Each rVar As DataRow In variables.Rows
+            Dim id As String = CStr(rVar("IDVariable"))
+            If Not dt.Columns.Contains(id) Then dt.Columns.Add(id, GetType(String))
+            If Not dt.Columns.Contains(id & "_N") Then dt.Columns.Add(id & "_N", GetType(Double))
+        Next
+        Return variables
     End Function
 End Class

@@ -25,12 +25,7 @@ Partial Public Class BdgEntradaAnalisis
         If data.Detalle = enumDetalleEntradaUva.PartesCartillista Then vista = "vBdgCIAnalisiEntradaUvaCartillista"
         If data.Detalle = enumDetalleEntradaUva.DeclaradoEnFinca Then vista = "vBdgCIAnalisiEntradaUvaFinca"
         Dim dt As DataTable = AdminData.GetData(vista, data.Filtro, Nothing, "Fecha, NEntrada")
-        Dim variables As DataTable = AdminData.GetData("tbBdgAnalisisVariable", New StringFilterItem("IDAnalisis", data.IDAnalisis), Nothing, "Orden")
-        For Each rVar As DataRow In variables.Rows
-            Dim id As String = CStr(rVar("IDVariable"))
-            If Not dt.Columns.Contains(id) Then dt.Columns.Add(id, GetType(String))
-            If Not dt.Columns.Contains(id & "_N") Then dt.Columns.Add(id & "_N", GetType(Double))
-        Next
+        Dim variables As DataTable = BdgAnalisisCabecera.ColumnasPlantilla(dt, data.IDAnalisis)
         If dt.Rows.Count = 0 OrElse variables.Rows.Count = 0 Then Return dt
 
         Dim entradas As New List(Of Object)

@@ -18,12 +18,7 @@ Partial Public Class BdgFincaAnalisis
     ''' </summary>
     <Task()> Public Shared Function getAnalisis(ByVal data As StGetGAnalisis, ByVal services As ServiceProvider) As DataTable
         Dim dt As DataTable = AdminData.GetData("vBdgCIResultAnalisisFincaDetallada", data.Filtro, Nothing, "Fecha")
-        Dim variables As DataTable = AdminData.GetData("tbBdgAnalisisVariable", New StringFilterItem("IDAnalisis", data.IDAnalisis), Nothing, "Orden")
-        For Each rVar As DataRow In variables.Rows
-            Dim id As String = CStr(rVar("IDVariable"))
-            If Not dt.Columns.Contains(id) Then dt.Columns.Add(id, GetType(String))
-            If Not dt.Columns.Contains(id & "_N") Then dt.Columns.Add(id & "_N", GetType(Double))
-        Next
+        Dim variables As DataTable = BdgAnalisisCabecera.ColumnasPlantilla(dt, data.IDAnalisis)
         If dt.Rows.Count = 0 OrElse variables.Rows.Count = 0 Then Return dt
 
         Dim porDia As New Dictionary(Of String, DataRow)

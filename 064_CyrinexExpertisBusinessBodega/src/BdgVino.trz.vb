@@ -32,19 +32,7 @@ Partial Public Class BdgVino
     <Task()> Public Shared Function GetSalidasYStockGrafo(ByVal data As DataGetSalidasYStockGrafo, ByVal services As ServiceProvider) As DataResultGetSalidasYStockGrafo
         Dim result As New DataResultGetSalidasYStockGrafo
         If data.IDVinos Is Nothing OrElse data.IDVinos.Length = 0 Then Return result
-        Dim alcanzados As New List(Of Guid)
-        Dim frontera As New List(Of Guid)
-        For Each id As Guid In data.IDVinos
-            If Not alcanzados.Contains(id) Then alcanzados.Add(id) : frontera.Add(id)
-        Next
-        While frontera.Count > 0
-            Dim dtDestino As DataTable = AdminData.GetData("tbBdgVinoEstructura", New InListFilterItem("IDVinoComponente", frontera.Cast(Of Object).ToArray, FilterType.Guid))
-            frontera = New List(Of Guid)
-            For Each r As DataRow In dtDestino.Rows
-                Dim id As Guid = CType(r("IDVino"), Guid)
-                If Not alcanzados.Contains(id) Then alcanzados.Add(id) : frontera.Add(id)
-            Next
-        End While
+        Dim alcanzados As HashSet(Of Guid) = VinosHechosDe(data.IDVinos)
 
         Dim dtVinos As DataTable = AdminData.GetData("tbBdgVino", New InListFilterItem("IDVino", alcanzados.Cast(Of Object).ToArray, FilterType.Guid))
         Dim lotes As New List(Of String)

@@ -58,7 +58,11 @@ Partial Public Class BdgVino
 
     ''' <summary>The wines given and every wine made from them (tbBdgVinoEstructura), however many steps up.</summary>
     Private Shared Function VinosHechosDe(ByVal origen As DataTable) As HashSet(Of Guid)
-        Dim hechos As New HashSet(Of Guid)(origen.AsEnumerable.Select(Function(r) CType(r("IDVino"), Guid)))
+        Return VinosHechosDe(origen.AsEnumerable.Select(Function(r) CType(r("IDVino"), Guid)))
+    End Function
+
+    Private Shared Function VinosHechosDe(ByVal origen As IEnumerable(Of Guid)) As HashSet(Of Guid)
+        Dim hechos As New HashSet(Of Guid)(origen)
         Dim nuevos As List(Of Guid) = hechos.ToList
         While nuevos.Count > 0
             Dim f As New InListFilterItem("IDVinoComponente", nuevos.Cast(Of Object).ToArray, FilterType.Guid)

@@ -27,12 +27,7 @@ Partial Public Class BdgVinoAnalisis
         If Not data.Filtro Is Nothing AndAlso data.Filtro.Count > 0 Then f.Add(data.Filtro)
         If data.SoloUltimo Then f.Add(New NumberFilterItem("EsUltimoAnalisisDepArt", 1))
         Dim dt As DataTable = AdminData.GetData("vBdgCIAnalisiVinoDetallada", f, Nothing, "FechaAnalisis")
-        Dim variables As DataTable = AdminData.GetData("tbBdgAnalisisVariable", New StringFilterItem("IDAnalisis", data.IDAnalisis), Nothing, "Orden")
-        For Each rVar As DataRow In variables.Rows
-            Dim id As String = CStr(rVar("IDVariable"))
-            If Not dt.Columns.Contains(id) Then dt.Columns.Add(id, GetType(String))
-            If Not dt.Columns.Contains(id & "_N") Then dt.Columns.Add(id & "_N", GetType(Double))
-        Next
+        Dim variables As DataTable = BdgAnalisisCabecera.ColumnasPlantilla(dt, data.IDAnalisis)
         If dt.Rows.Count = 0 OrElse variables.Rows.Count = 0 Then Return dt
 
         Dim porAnalisis As New Dictionary(Of Guid, DataRow)
