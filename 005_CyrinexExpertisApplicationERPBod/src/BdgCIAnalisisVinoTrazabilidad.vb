@@ -113,7 +113,7 @@ Partial Public Class BdgCIAnalisisVinoTrazabilidad
         ' value.
         cbxUltimoAnalisis.Value = 1
 
-        Dim bo As New BdgAnalisis
+        Dim bo As New Business.Bodega.BdgAnalisis
         Dim dtTemp As DataTable = bo.Filter()
         If dtTemp IsNot Nothing AndAlso dtTemp.Rows.Count > 0 Then
             Dim rows() As DataRow
@@ -268,7 +268,7 @@ Partial Public Class BdgCIAnalisisVinoTrazabilidad
 
             Me.Grid.DataSource = Nothing
 
-            Dim h As New BdgVinoAnalisis
+            Dim h As New Business.Bodega.BdgVinoAnalisis
 
             If [Global].Length(Me.cbxAnalisisPlantilla.Text) > 0 Then
                 If Me.Grid.Columns.Count > 0 Then
@@ -289,7 +289,7 @@ Partial Public Class BdgCIAnalisisVinoTrazabilidad
                 ' Empty dates are sent as DateTime.MinValue and an empty tank type as -1. The
                 ' last-analysis flag is sent as a Boolean, True only when the combo holds
                 ' EsUltimoAnalisis.Si.
-                Dim task As New BdgVinoAnalisis.StGetAnalisisTraza(Me.cbxAnalisisPlantilla.Text, e.Filter.InnerFilter, Me.advArticuloActual.Text, Me.advDepositoActual.Text, _
+                Dim task As New Business.Bodega.BdgVinoAnalisis.StGetAnalisisTraza(Me.cbxAnalisisPlantilla.Text, e.Filter.InnerFilter, Me.advArticuloActual.Text, Me.advDepositoActual.Text, _
                                                                     IIf(Me.cbxUltimoAnalisis.Value = EsUltimoAnalisis.Si, True, False), _
                                                                     CType([Global].Nz(Me.clbFechaVinoDesde.Value, DateTime.MinValue), Date), _
                                                                     CType([Global].Nz(Me.clbFechaVinoHasta.Value, DateTime.MinValue), Date), _
@@ -303,7 +303,7 @@ Partial Public Class BdgCIAnalisisVinoTrazabilidad
                                                                     Me.advIDSubfamilia.Text, _
                                                                     Me.txtLote.Text)
 
-                dtResult = ExpertisApp.ExecuteTask(Of BdgVinoAnalisis.StGetAnalisisTraza, DataTable)(AddressOf BdgVinoAnalisis.getAnalisisTrazabilidad, task)
+                dtResult = ExpertisApp.ExecuteTask(Of Business.Bodega.BdgVinoAnalisis.StGetAnalisisTraza, DataTable)(AddressOf Business.Bodega.BdgVinoAnalisis.getAnalisisTrazabilidad, task)
 
                 If Me.dtResult IsNot Nothing AndAlso _
                         Me.dtResult.Rows.Count > 0 AndAlso _

@@ -68,7 +68,8 @@ Public Class BdgVinoAnalisis
     End Function
 
     ''' <summary>The analysis template, the wine and the dates asked for (MinValue: no limit); the filter
-    ''' narrows the analyses further. The other criteria are the traceability query's.</summary>
+    ''' narrows the analyses further. The other criteria are the traceability query's: its current wines'
+    ''' item, deposit, dates, state, deposit kind (-1: any), building, barrel, wood, type, family, subfamily and lot.</summary>
     <Serializable()> Public Class StGetAnalisisTraza
         Public IDAnalisis As String
         Public Filtro As Filter
@@ -78,16 +79,16 @@ Public Class BdgVinoAnalisis
         Public FechaDesde As Date
         Public FechaHasta As Date
         Public IDDeposito As String
-        Public Estado As Integer
+        Public TipoDeposito As Integer
         Public IDEstadoVino As String
         Public IDNave As String
-        Public IDAlmacen As String
-        Public IDVariedad As String
-        Public IDAnada As String
-        Public CFinca As String
-        Public IDCategoria As String
+        Public IDBarrica As String
+        Public IDMadera As String
+        Public IDTipo As String
+        Public IDFamilia As String
+        Public IDSubfamilia As String
         Public IDVino As Guid
-        Public Sub New(ByVal IDAnalisis As String, ByVal Filtro As Filter, ByVal IDArticulo As String, ByVal Lote As String, ByVal SoloUltimo As Boolean, ByVal FechaDesde As Date, ByVal FechaHasta As Date, ByVal IDDeposito As String, ByVal Estado As Integer, ByVal IDEstadoVino As String, ByVal IDNave As String, ByVal IDAlmacen As String, ByVal IDVariedad As String, ByVal IDAnada As String, ByVal CFinca As String, ByVal IDCategoria As String)
+        Public Sub New(ByVal IDAnalisis As String, ByVal Filtro As Filter, ByVal IDArticulo As String, ByVal IDDeposito As String, ByVal SoloUltimo As Boolean, ByVal FechaDesde As Date, ByVal FechaHasta As Date, ByVal IDEstadoVino As String, ByVal TipoDeposito As Integer, ByVal IDNave As String, ByVal IDBarrica As String, ByVal IDMadera As String, ByVal IDTipo As String, ByVal IDFamilia As String, ByVal IDSubfamilia As String, ByVal Lote As String)
             Me.IDAnalisis = IDAnalisis
             Me.Filtro = Filtro
             Me.IDArticulo = IDArticulo
@@ -96,14 +97,14 @@ Public Class BdgVinoAnalisis
             Me.FechaDesde = FechaDesde
             Me.FechaHasta = FechaHasta
             Me.IDDeposito = IDDeposito
-            Me.Estado = Estado
+            Me.TipoDeposito = TipoDeposito
             Me.IDEstadoVino = IDEstadoVino
             Me.IDNave = IDNave
-            Me.IDAlmacen = IDAlmacen
-            Me.IDVariedad = IDVariedad
-            Me.IDAnada = IDAnada
-            Me.CFinca = CFinca
-            Me.IDCategoria = IDCategoria
+            Me.IDBarrica = IDBarrica
+            Me.IDMadera = IDMadera
+            Me.IDTipo = IDTipo
+            Me.IDFamilia = IDFamilia
+            Me.IDSubfamilia = IDSubfamilia
         End Sub
     End Class
 
@@ -112,8 +113,10 @@ Public Class BdgVinoAnalisis
     ''' was made from (tbBdgVinoEstructura), nearest first. One row: IDAnalisis, NVinoAnalisis, FechaAnalisis,
     ''' IDVinoPadre (the wine analysed), IDVinoHijo (the wine asked for) and, per variable of the template, its
     ''' value as text (IDVariable) and as a number (IDVariable &amp; "_N"). No row where none is found.
+    ''' Without a wine, the traceability query's rows (AnalisisTrazabilidadVinos).
     ''' </summary>
     <Task()> Public Shared Function getAnalisisTrazabilidad(ByVal data As StGetAnalisisTraza, ByVal services As ServiceProvider) As DataTable
+        If data.IDVino = Guid.Empty Then Return AnalisisTrazabilidadVinos(data, services)
         Dim dt As New DataTable
         dt.Columns.Add("IDAnalisis", GetType(String))
         dt.Columns.Add("NVinoAnalisis", GetType(String))

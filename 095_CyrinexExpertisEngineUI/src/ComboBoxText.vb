@@ -17,6 +17,22 @@ Public Class ComboBoxText
         End Get
     End Property
 
+    ''' <summary>Clears the text the combo shows (the factory situation query's filter clearing).</summary>
+    Public Sub Clear()
+        mOwner.Text = String.Empty
+    End Sub
+
+    ''' <summary>The text the combo shows; an empty text clears it (the wines' analyses along their
+    ''' traceability clear their combos so on the filter's clearing).</summary>
+    Public Property Text() As String
+        Get
+            Return mOwner.Text
+        End Get
+        Set(ByVal value As String)
+            mOwner.Text = value
+        End Set
+    End Property
+
 End Class
 
 Partial Class ComboBox

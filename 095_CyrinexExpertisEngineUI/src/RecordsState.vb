@@ -200,4 +200,6 @@ Public Enum RecordsState
     NewModifing = [New]
     ' The wines' traceability (005): its records being read (Reading), a state the screen bases here never enter.
     Reading = 9
+    ' The wines' analyses along their traceability (005): the rows its query filled by code, shown (Filtering).
+    Filtering = Saved
 End Enum
