@@ -121,7 +121,7 @@ Partial Public Class BdgFacturacion
         ' Checks are cleared before every requery, so rows ticked under another term never reach
         ' CrearFacturas.
         Me.VtosProveedor.UnCheckAllRecords()
-        e.Filter.Add(New Engine.GuidFilterItem("IDVendimiaVto", Engine.FilterOperator.Equal, Me.cmbVencimiento.Value))
+        e.Filter.Add(New Engine.NumberFilterItem("IDVendimiaVto", Engine.FilterOperator.Equal, Me.cmbVencimiento.Value))
     End Sub
 
     Private Sub AccionCalcular()
@@ -161,17 +161,17 @@ Partial Public Class BdgFacturacion
     Private Sub AccionDesglosar()
 
         Dim sIdProv As String = String.Empty
-        Dim idVto As Guid
+        Dim idVto As Integer
         Dim iTipoVariedad As Integer
         If Not IsDBNull(VtosProveedor.GetValue("IDProveedor")) Then sIdProv = VtosProveedor.GetValue("IDProveedor")
         If Not IsDBNull(Me.cmbVencimiento.Value) Then idVto = Me.cmbVencimiento.Value
         If Not IsDBNull(Me.VtosProveedor.GetValue("TipoVariedad")) Then iTipoVariedad = VtosProveedor.GetValue("TipoVariedad")
 
         ' Both a supplier and a term are required. A DBNull or Nothing term leaves idVto as
-        ' Guid.Empty, which stops the action.
-        If Len(sIdProv) <> 0 AndAlso Not idVto.Equals(Guid.Empty) Then
+        ' 0, which stops the action.
+        If Len(sIdProv) <> 0 AndAlso idVto <> 0 Then
             Dim f As New Engine.Filter
-            f.Add(New Engine.GuidFilterItem("IDVendimiaVto", idVto))
+            f.Add(New Engine.NumberFilterItem("IDVendimiaVto", idVto))
             f.Add(New Engine.StringFilterItem("IDProveedor", sIdProv))
             f.Add(New Engine.NumberFilterItem("TipoVariedad", iTipoVariedad))
 
@@ -249,7 +249,7 @@ Partial Public Class BdgFacturacion
     Private Sub AccionExportEntradaVtoToExcel()
 
         Dim f As New Engine.Filter()
-        f.Add(New Engine.GuidFilterItem("IDVendimiaVto", Me.cmbVencimiento.Value))
+        f.Add(New Engine.NumberFilterItem("IDVendimiaVto", Me.cmbVencimiento.Value))
 
         ' The export covers every intake line of the selected term, not only the checked rows. An
         ' empty result exports nothing and shows no message.
@@ -276,15 +276,15 @@ Partial Public Class BdgFacturacion
     Private Sub AccionAsignarExcedente()
 
         Dim sIdProv As String = String.Empty
-        Dim idVto As Guid
+        Dim idVto As Integer
         Dim iTipoVariedad As Integer
         If Not IsDBNull(VtosProveedor.GetValue("IDProveedor")) Then sIdProv = VtosProveedor.GetValue("IDProveedor")
         If Not IsDBNull(Me.cmbVencimiento.Value) Then idVto = Me.cmbVencimiento.Value
         If Not IsDBNull(Me.VtosProveedor.GetValue("TipoVariedad")) Then iTipoVariedad = VtosProveedor.GetValue("TipoVariedad")
 
-        If Len(sIdProv) <> 0 AndAlso Not idVto.Equals(Guid.Empty) Then
+        If Len(sIdProv) <> 0 AndAlso idVto <> 0 Then
             Dim f As New Engine.Filter
-            f.Add(New Engine.GuidFilterItem("IDVendimiaVto", idVto))
+            f.Add(New Engine.NumberFilterItem("IDVendimiaVto", idVto))
             f.Add(New Engine.StringFilterItem("IDProveedor", sIdProv))
             f.Add(New Engine.NumberFilterItem("TipoVariedad", iTipoVariedad))
 
@@ -298,15 +298,15 @@ Partial Public Class BdgFacturacion
     Private Sub AccionVerDetalleEntradas()
 
         Dim sIdProv As String = String.Empty
-        Dim idVto As Guid
+        Dim idVto As Integer
         Dim iTipoVariedad As Integer
         If Not IsDBNull(VtosProveedor.GetValue("IDProveedor")) Then sIdProv = VtosProveedor.GetValue("IDProveedor")
         If Not IsDBNull(Me.cmbVencimiento.Value) Then idVto = Me.cmbVencimiento.Value
         If Not IsDBNull(Me.VtosProveedor.GetValue("TipoVariedad")) Then iTipoVariedad = VtosProveedor.GetValue("TipoVariedad")
 
-        If Len(sIdProv) <> 0 AndAlso Not idVto.Equals(Guid.Empty) Then
+        If Len(sIdProv) <> 0 AndAlso idVto <> 0 Then
             Dim f As New Engine.Filter
-            f.Add(New Engine.GuidFilterItem("IDVendimiaVto", idVto))
+            f.Add(New Engine.NumberFilterItem("IDVendimiaVto", idVto))
             f.Add(New Engine.StringFilterItem("IDProveedor", sIdProv))
             f.Add(New Engine.NumberFilterItem("TipoVariedad", iTipoVariedad))
 

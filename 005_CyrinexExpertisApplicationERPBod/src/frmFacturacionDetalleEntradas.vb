@@ -18,6 +18,7 @@ Public Class frmFacturacionDetalleEntradas
                 Exit For
             End If
         Next
+        Me.Grid.Actions.Add("Abrir Entrada", AddressOf AccionAbrirEntrada)
     End Sub
 
     Public Overrides ReadOnly Property RequeryRecords() As Engine.RequeryMode
