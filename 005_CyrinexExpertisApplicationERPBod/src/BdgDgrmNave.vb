@@ -45,6 +45,7 @@ Public Class BdgDgrmNave : Inherits Expertis.Engine.UI.SimpleMnto
         ' Article colours changed from the plan collect in this data item.
         mArtColor = New NeededData
         mArtColor.ViewName = "frmBdgDgrmNaveColor"
+        mArtColor.Name = mArtColor.ViewName
         mArtColor.EntityName = GetType(Business.Negocio.Articulo).Name
         mArtColor.Filter = filtro
         Me.AddDataItem(mArtColor)
@@ -172,7 +173,7 @@ Public Class BdgDgrmNave : Inherits Expertis.Engine.UI.SimpleMnto
         Dim rwDepVinos As DataRow() = Me.GetVinos(rwDep("IDDeposito"))
         Dim oCtlDpst As CtrlDepositoBase
 
-        If rwDep("TipoDeposito") = TipoDeposito.PilaBarricas Then
+        If rwDep("TipoDeposito") = TipoDeposito.Barrica Then
             oCtlDpst = New CtrlPilaBarricas
             CType(oCtlDpst, CtrlPilaBarricas).Base = rwDep("Base")
             CType(oCtlDpst, CtrlPilaBarricas).Altura = rwDep("Altura")
@@ -276,6 +277,7 @@ Public Class BdgDgrmNave : Inherits Expertis.Engine.UI.SimpleMnto
 
     Private Sub AccionCosteVino()
         Dim f As New frmLanzarCosteVino
+        f.Nave = CStr(Me.CurrentRow("IDNave"))
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim dave As New Business.Bodega.BdgNave
             Dim st As New Business.Bodega.BdgNave.StCrearVinosCentro(f.Nave, f.FechaDesde, f.FechaHasta)

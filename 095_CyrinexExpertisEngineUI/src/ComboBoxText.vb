@@ -17,8 +17,9 @@ Public Class ComboBoxText
         End Get
     End Property
 
-    ''' <summary>Clears the text the combo shows (the factory situation query's filter clearing).</summary>
+    ''' <summary>Clears the combo's value and the text it shows (the factory situation query's filter clearing).</summary>
     Public Sub Clear()
+        mOwner.Value = Nothing
         mOwner.Text = String.Empty
     End Sub
 

@@ -314,7 +314,8 @@ namespace Janus.Windows.GridEX.EditControls
             set
             {
                 looseValue = null;
-                if (value == null || value is DBNull) { cb.SelectedIndex = -1; if (cb.DropDownStyle != ComboBoxStyle.DropDownList) cb.Text = ""; CheckValueChanged(); return; }
+                // A list-bound WinForms combo moves back to its first item on the first -1, so it is set twice.
+                if (value == null || value is DBNull) { cb.SelectedIndex = -1; cb.SelectedIndex = -1; if (cb.DropDownStyle != ComboBoxStyle.DropDownList) cb.Text = ""; CheckValueChanged(); return; }
                 int found = -1;
                 for (int i = 0; i < cb.Items.Count; i++)
                 {
