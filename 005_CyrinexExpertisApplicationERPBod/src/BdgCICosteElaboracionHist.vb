@@ -26,7 +26,7 @@ Public Class BdgCICosteElaboracionHist
 
     Private Sub BdgCICosteElaboracionHist_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The harvest filter starts on the latest harvest, so the first query is limited to it.
-        CmbVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, Nothing)
+        CmbVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, Nothing)
         LoadEnums()
         LoadToolbarActions()
         LoadGridActions()

@@ -23,7 +23,7 @@ Public Class frmBorrarCosteVendimiaAgrup
         ' Preselects the latest harvest only when the caller set none before the form loaded.
         If Engine.[Global].Length(cboIDVendimia.Value) = 0 Then
             cboIDVendimia.Value = ExpertisApp.ExecuteTask(Of Object, Integer)(
-              AddressOf BdgVendimia.UltimaVendimia, New Object())
+              AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, New Object())
         End If
 
     End Sub

@@ -59,7 +59,7 @@ Public Class frmLanzarCosteVendimia
             ' Runs only at run time, so the designer never calls the business task; the dialog
             ' defaults to the latest harvest and today's date.
             Dim NumVendimia As Integer = ExpertisApp.ExecuteTask(Of Object, Integer) _
-               (AddressOf BdgVendimia.UltimaVendimia, Nothing)
+               (AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, Nothing)
             clbFecha.Value = Today
             txtVendimia.Text = NumVendimia
 

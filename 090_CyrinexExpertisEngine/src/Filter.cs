@@ -218,6 +218,11 @@ namespace Cyrinex.Expertis.Engine
 				this.Add(fieldName, @operator, value);
 				return;
 			}
+			if (@operator == FilterOperator.IsNull)
+			{
+				Add(new IsNullFilterItem(fieldName, true));
+				return;
+			}
 			if (@operator == FilterOperator.Like)
 			{
 				// A LIKE on the text given.

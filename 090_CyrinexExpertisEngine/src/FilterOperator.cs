@@ -47,7 +47,9 @@ namespace Cyrinex.Expertis.Engine
         Like = 20,
         // A numeric field whose bits all lie within the value given, a mask ((field & value) = field):
         // the purchase self-invoicing's delivery lines of the types that go into stock.
-        BitwiseAnd = 21
+        BitwiseAnd = 21,
+        // The field is null, whatever the value (the wine cost queries' empty deposits); Filter.Add makes it an IsNullFilterItem.
+        IsNull = 22
     }
     #endregion
 }

@@ -51,6 +51,8 @@ namespace Cyrinex.Expertis.Engine
         General = Automatic,
         // ... and the till's cash count (019) DontCare for a value typed by its own type.
         DontCare = Automatic,
+        // ... and the wine cost queries (005) None for a value typed by its own type.
+        None = Automatic,
         // ... and the till's (019) unmarking of the records it marked, by number (All).
         All = Numeric,
         // ... and the quality queries' name for a date (011).

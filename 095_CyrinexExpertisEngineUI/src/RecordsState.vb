@@ -58,6 +58,8 @@ Public Enum RecordsState
     ' (Any), and a new configuration being designed (Added).
     Any = Initialize
     Added = [New]
+    ' ... and the wine processing cost query (005), whose checked rows are acted on, no record edited (UnknownChanges).
+    UnknownChanges = Saved
     ' ... and the receipt labels screen (171): its rows shown, with no pending change (Browsing).
     Browsing = Saved
     ' ... and the sales notes' print list (113): its rows shown with no pending change (Unmodified), and

@@ -76,6 +76,8 @@ namespace Janus.Windows.EditControls
         public object CheckedValue { get; set; } = true;
         public object UncheckedValue { get; set; } = false;
         public object IndeterminatedValue { get; set; } = DBNull.Value;
+        /// <summary>Where the text stands in the control's height (kept).</summary>
+        public TextAlignment TextVerticalAlignment { get; set; }
         /// <summary>Where the text stands in the control's width (near, centred, far): WinForms' TextAlign.</summary>
         public TextAlignment TextAlignment
         {
