@@ -111,12 +111,12 @@ Partial Public Class BdgVino
     ''' <summary>
     ''' The wine's traceability: the wine (id 1, idpdr 0), then each wine it was made from (tbBdgVinoEstructura)
     ''' under the wine it went into, with its share of the traced wine (Prctj) and the operation that made it
-    ''' (vBdgTrazabilidadVino); a wine made by an operation of the type given is not followed further down.
+    ''' (tbBdgOperacion); a wine made by an operation of the type given is not followed further down.
     ''' Rows come parent first, ids growing.
     ''' </summary>
     <Task()> Public Shared Function ExplosionTrazabilidad(ByVal data As StExplosionTraza, ByVal services As ServiceProvider) As DataTable
         Dim dt As DataTable = NuevaTablaTraza()
-        AñadirVinoTraza(dt, data.IDVino, 0, 100, data.IDTipoOperacion, New List(Of Guid))
+        AñadirVinoTraza(dt, data.IDVino, 0, data.IDTipoOperacion, services)
         Return dt
     End Function
 
@@ -155,7 +155,7 @@ Partial Public Class BdgVino
         f.Add(New StringFilterItem("IDArticulo", av("IDArticulo")))
         f.Add(New StringFilterItem("Lote", av("Lote")))
         For Each v As DataRow In AdminData.GetData("tbBdgVino", f, "IDVino").Rows
-            AñadirVinoTraza(dt, CType(v("IDVino"), Guid), 1, 100, data.IDTipoOperacion, New List(Of Guid))
+            AñadirVinoTraza(dt, CType(v("IDVino"), Guid), 1, data.IDTipoOperacion, services)
         Next
         Return dt
     End Function
@@ -178,39 +178,47 @@ Partial Public Class BdgVino
         Return dt
     End Function
 
-    Private Shared Sub AñadirVinoTraza(ByVal dt As DataTable, ByVal IDVino As Guid, ByVal idpdr As Integer, ByVal Prctj As Double, ByVal IDTipoOperacion As String, ByVal camino As List(Of Guid))
-        Dim dtVino As DataTable = AdminData.GetData("vBdgTrazabilidadVino", New GuidFilterItem("IDVino", IDVino))
-        If dtVino.Rows.Count = 0 Then Return
-        Dim v As DataRow = dtVino.Rows(0)
-        Dim r As DataRow = dt.NewRow
-        Dim id As Integer = dt.Rows.Count + 1
-        r("id") = id
-        r("idpdr") = idpdr
-        r("IDNodo") = IDVino.ToString
-        r("TipoNodo") = "VI"
-        r("IDVino") = IDVino
-        r("IDDeposito") = v("IDDeposito")
-        r("IDArticulo") = v("IDArticulo")
-        r("Lote") = v("Lote")
-        r("Fecha") = v("Fecha")
-        r("NOperacion") = v("NOperacion")
-        r("IDTipoOperacion") = v("IDTipoOperacion")
-        r("Prctj") = Prctj
-        dt.Rows.Add(r)
-        If camino.Contains(IDVino) Then Return
-        If Length(IDTipoOperacion) > 0 AndAlso String.Equals(v("IDTipoOperacion") & String.Empty, IDTipoOperacion, StringComparison.OrdinalIgnoreCase) Then Return
-
-        Dim comp As DataTable = AdminData.GetData("tbBdgVinoEstructura", New GuidFilterItem("IDVino", IDVino))
-        Dim total As Double = 0
-        For Each c As DataRow In comp.Rows
-            total += CDbl(Nz(c("Cantidad"), 0))
+    ''' <summary>
+    ''' The wine's origin tree (ExplosionDetalladaArbol) under the row idpdr, each wine with the type of the operation that
+    ''' made it (tbBdgVino, tbBdgOperacion); below a wine made by an operation of the type given the tree is cut.
+    ''' </summary>
+    Private Shared Sub AñadirVinoTraza(ByVal dt As DataTable, ByVal IDVino As Guid, ByVal idpdr As Integer, ByVal IDTipoOperacion As String, ByVal services As ServiceProvider)
+        Dim arbol As List(Of VinoExplosionArbol) = ExplosionDetalladaArbol(New DataExplosionDetalladaArbol(IDVino, Nothing), services).ExplosionArbol
+        Dim vinos() As Object = arbol.Select(Function(n) CObj(n.IDVino)).Distinct.ToArray
+        Dim operaciones As New Dictionary(Of Guid, String)
+        For Each v As DataRow In AdminData.GetData("tbBdgVino", New InListFilterItem("IDVino", vinos, FilterType.Guid), "IDVino, NOperacion").Rows
+            operaciones(CType(v("IDVino"), Guid)) = v("NOperacion") & String.Empty
         Next
-        If total = 0 Then Return
-        camino.Add(IDVino)
-        For Each c As DataRow In comp.Rows
-            AñadirVinoTraza(dt, CType(c("IDVinoComponente"), Guid), id, Prctj * CDbl(Nz(c("Cantidad"), 0)) / total, IDTipoOperacion, camino)
+        Dim tipos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Dim nums() As Object = operaciones.Values.Where(Function(o) Length(o) > 0).Select(Function(o) CObj(o)).Distinct.ToArray
+        If nums.Length > 0 Then
+            For Each o As DataRow In AdminData.GetData("tbBdgOperacion", New InListFilterItem("NOperacion", nums, FilterType.String), "NOperacion, IDTipoOperacion").Rows
+                tipos(CStr(o("NOperacion"))) = o("IDTipoOperacion") & String.Empty
+            Next
+        End If
+        ' Each node of the tree kept, by its row's id; a node whose parent was cut or left out is left out.
+        Dim ids As New Dictionary(Of Integer, Integer)
+        Dim cortados As New HashSet(Of Integer)
+        For Each n As VinoExplosionArbol In arbol
+            If n.IDPdr <> 0 AndAlso (Not ids.ContainsKey(n.IDPdr) OrElse cortados.Contains(n.IDPdr)) Then Continue For
+            Dim r As DataRow = dt.NewRow
+            r("id") = dt.Rows.Count + 1
+            r("idpdr") = If(n.IDPdr = 0, idpdr, ids(n.IDPdr))
+            r("IDNodo") = n.IDVino.ToString
+            r("TipoNodo") = "VI"
+            r("IDVino") = n.IDVino
+            r("IDDeposito") = n.IDDeposito
+            r("IDArticulo") = n.IDArticulo
+            r("Lote") = n.Lote
+            If n.Fecha <> Date.MinValue Then r("Fecha") = n.Fecha
+            Dim NOperacion As String = operaciones(n.IDVino)
+            r("NOperacion") = NOperacion
+            If tipos.ContainsKey(NOperacion) Then r("IDTipoOperacion") = tipos(NOperacion)
+            r("Prctj") = CDbl(n.Prctj)
+            dt.Rows.Add(r)
+            ids(n.ID) = CInt(r("id"))
+            If Length(IDTipoOperacion) > 0 AndAlso String.Equals(r("IDTipoOperacion") & String.Empty, IDTipoOperacion, StringComparison.OrdinalIgnoreCase) Then cortados.Add(n.ID)
         Next
-        camino.Remove(IDVino)
     End Sub
 
 #End Region

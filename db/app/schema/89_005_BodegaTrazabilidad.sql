@@ -16,14 +16,6 @@ CREATE OR REPLACE VIEW "frmBdgTrazabilidadComponente" AS
 CREATE OR REPLACE VIEW "frmBdgTrazabilidadFitosanitario" AS
     SELECT m."IDVino", m."IDArticulo", m."Lote" FROM "tbBdgVinoMaterial" m WHERE m."Vendimia" IS NULL;
 
--- A wine of the traceability tree: its item, lot, deposit, date and the operation (and its type) that made it.
-CREATE OR REPLACE VIEW "vBdgTrazabilidadVino" AS
-    SELECT v."IDVino", v."IDArticulo", v."Lote",
-           coalesce((SELECT dv."IDDeposito" FROM "tbBdgDepositoVino" dv WHERE dv."IDVino" = v."IDVino" LIMIT 1), v."IDDeposito") AS "IDDeposito",
-           v."Fecha", v."NOperacion", o."IDTipoOperacion"
-      FROM "tbBdgVino" v
-      LEFT JOIN "tbBdgOperacion" o ON o."NOperacion" = v."NOperacion";
-
 -- The sales note lots of an item and lot (IDTipoMovimiento 2: a sale).
 CREATE OR REPLACE VIEW "vBdgTrazabilidadVinoSalidas" AS
     SELECT l."IDArticulo", lt."Lote", 2 AS "IDTipoMovimiento", c."IDAlbaran" AS "IDDocumento", c."NAlbaran" AS "Documento",
