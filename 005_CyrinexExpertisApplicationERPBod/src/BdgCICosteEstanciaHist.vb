@@ -57,8 +57,8 @@ Public Class BdgCICosteEstanciaHist
                 Me.Cursor = Cursors.WaitCursor
                 ' The building and date range come from the dialog, so the user may have changed
                 ' them from the row's values.
-                Dim objLanzarParams As New BdgNave.StCrearVinosCentro(frmLanzar.Nave, frmLanzar.FechaDesde, frmLanzar.FechaHasta)
-                ExpertisApp.ExecuteTask(Of BdgNave.StCrearVinosCentro)(AddressOf BdgNave.CrearVinosCentro, objLanzarParams)
+                Dim objLanzarParams As New Business.Bodega.BdgNave.StCrearVinosCentro(frmLanzar.Nave, frmLanzar.FechaDesde, frmLanzar.FechaHasta)
+                ExpertisApp.ExecuteTask(Of Business.Bodega.BdgNave.StCrearVinosCentro)(AddressOf Business.Bodega.BdgNave.CrearVinosCentro, objLanzarParams)
                 Me.Cursor = Cursors.Arrow
                 ExpertisApp.GenerateMessage("Operación realizada con éxito.")
                 ' The grid is requeried after the task so the new cost rows show up.

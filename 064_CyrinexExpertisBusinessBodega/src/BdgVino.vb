@@ -20,21 +20,22 @@ Partial Public Class BdgVino
     End Function
 
     ''' <summary>The date, the filter on the deposits' wines (IDDeposito, IDArticulo, Lote, ...) and whether
-    ''' the wines held at 0 are wanted too.</summary>
+    ''' the wines are valued (the screen's Valorado).</summary>
     <Serializable()> Public Class StDepositosEnFecha
         Public Fecha As Date
         Public Filtro As Filter
-        Public ConCantidadCero As Boolean
-        Public Sub New(ByVal Fecha As Date, ByVal Filtro As Filter, ByVal ConCantidadCero As Boolean)
+        Public Valorado As Boolean
+        Public Sub New(ByVal Fecha As Date, ByVal Filtro As Filter, ByVal Valorado As Boolean)
             Me.Fecha = Fecha
             Me.Filtro = Filtro
-            Me.ConCantidadCero = ConCantidadCero
+            Me.Valorado = Valorado
         End Sub
     End Class
 
     ''' <summary>
-    ''' The wines the deposits hold on the date (vBdgDepositoVino: a wine filled by then): IDVino, IDDeposito,
-    ''' and the quantity (QFecha), in the deposit's unit.
+    ''' The wines the deposits hold on the date (vBdgDepositoVinoFecha: a wine filled by then): IDVino, IDDeposito,
+    ''' the deposit's building and kind, the wine's item and lot, the quantity (QFecha) in the deposit's unit, its
+    ''' litres (QLitros) and, if valued, its value at the date (Importe).
     ''' </summary>
     <Task()> Public Shared Function DepositosEnFecha(ByVal data As StDepositosEnFecha, ByVal services As ServiceProvider) As DataTable
         Dim f As New Filter
@@ -43,8 +44,9 @@ Partial Public Class BdgVino
         fFecha.Add(New IsNullFilterItem("Fecha", True))
         fFecha.Add(New DateFilterItem("Fecha", FilterOperator.LessThanOrEqual, data.Fecha))
         f.Add(fFecha)
-        If Not data.ConCantidadCero Then f.Add(New NumberFilterItem("Cantidad", FilterOperator.GreaterThan, 0))
-        Dim dt As DataTable = AdminData.GetData("vBdgDepositoVino", f, "IDVino, IDDeposito, Cantidad AS QFecha", "IDDeposito")
+        f.Add(New NumberFilterItem("Cantidad", FilterOperator.GreaterThan, 0))
+        Dim dt As DataTable = AdminData.GetData("vBdgDepositoVinoFecha", f, cnCamposDepositosEnFecha, "IDDeposito")
+        ValorarDepositosEnFecha(dt, data.Fecha, data.Valorado)
         Return dt
     End Function
 

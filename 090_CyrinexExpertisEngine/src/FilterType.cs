@@ -53,6 +53,8 @@ namespace Cyrinex.Expertis.Engine
         DontCare = Automatic,
         // ... and the wine cost queries (005) None for a value typed by its own type.
         None = Automatic,
+        // ... and the stay cost history (005) Literal for a text code, Autosearch for a value typed by its own type.
+        Literal = String, Autosearch = Automatic,
         // ... and the till's (019) unmarking of the records it marked, by number (All).
         All = Numeric,
         // ... and the quality queries' name for a date (011).

@@ -60,6 +60,9 @@ Public Enum RecordsState
     Added = [New]
     ' ... and the wine processing cost query (005), whose checked rows are acted on, no record edited (UnknownChanges).
     UnknownChanges = Saved
+    ' ... and the stay cost history and the deposits at a date (005): the query's rows shown, no record edited (Copying, Seleccionando).
+    Copying = Saved
+    Seleccionando = Saved
     ' ... and the receipt labels screen (171): its rows shown, with no pending change (Browsing).
     Browsing = Saved
     ' ... and the sales notes' print list (113): its rows shown with no pending change (Unmodified), and
