@@ -89,7 +89,7 @@ Public Class BdgCIGeneracionObraFinca
     Private Sub AbrirObra()
         If Length(Grid.GetValue("IDObra")) = 0 Then Exit Sub
         If ExpertisApp.IsFormOpen(CN_Obras) Then ExpertisApp.CloseForm(CN_Obras)
-        ExpertisApp.OpenForm(CN_Obras, New StringFilterItem("IDObra", FilterOperator.Equal, Grid.GetValue("NObra")), Nothing, Nothing)
+        ExpertisApp.OpenForm(CN_Obras, New StringFilterItem("NObra", FilterOperator.Equal, Grid.GetValue("NObra")), Nothing, Nothing)
     End Sub
 
     Private Sub AbrirObraFinca()

@@ -289,7 +289,8 @@ Partial Public Class BdgObraFinca
 
     Private Sub RefreshArbolTrabajos()
         blnPintarTrabajos = True
-        ArbolTrabajos()                                                             'Actualiza el arbol de trabajos
+        ' Before a project's works are read (the options set on loading) there is no tree to paint.
+        If Not dtTrabajos Is Nothing Then ArbolTrabajos() 'Actualiza el arbol de trabajos
     End Sub
 
     Private Sub ArbolTrabajos()

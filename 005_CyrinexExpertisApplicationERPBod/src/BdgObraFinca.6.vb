@@ -410,7 +410,7 @@ Partial Public Class BdgObraFinca
     ''' </summary>
     ''' <param name="intIdTrabajo">ID del trabajo a comprobar</param>
     ''' <param name="intTipoFacturacion">tipo de facturacion a comprobar</param>
-    Private Function ValidarTipoFacturacionTrabajo(ByVal intIdTrabajo As Integer, ByVal intTipoFacturacion As Lornezo.Business.BusinessEnum.enumotTipoFacturacion) As Boolean
+    Private Function ValidarTipoFacturacionTrabajo(ByVal intIdTrabajo As Integer, ByVal intTipoFacturacion As BusinessEnum.enumotTipoFacturacion) As Boolean
         ' With no works table, no rows or no matching work, the function returns False.
         If Not IsNothing(dtTrabajos) AndAlso dtTrabajos.Rows.Count > 0 Then
             Dim hDataView As DataView

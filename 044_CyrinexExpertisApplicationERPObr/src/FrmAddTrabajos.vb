@@ -29,8 +29,8 @@ Public Class FrmAddTrabajos
     Public Function AbrirAltaTrabajos(ByVal IDObra As Integer, ByVal IDTipoObra As String, ByVal IDUDMedida As String, ByVal NumeroPedido As String, _
                                       ByVal IDTipoTrabajo As String, ByVal IDSubTipoTrabajo As String, ByVal IDSubSubTipoTrabajo As String, _
                                       ByVal IDTrabajo As Integer, ByVal NoAcumular As Boolean, ByVal GestionConstructoras As Boolean, _
-                                      ByVal parametros As BusinessData, ByVal IDMoneda As String, ByVal Facturable As Boolean, _
-                                      ByVal FechaInicio As Date, ByVal FechaFin As Date) As DataRow
+                                      ByVal parametros As BusinessData, Optional ByVal IDMoneda As String = "", Optional ByVal Facturable As Boolean = False, _
+                                      Optional ByVal FechaInicio As Date = Nothing, Optional ByVal FechaFin As Date = Nothing) As DataRow
         txtCodTrabajo.Text = IIf(Length(parametros("CodTrabajo")) > 0, parametros("CodTrabajo"), IDTipoTrabajo & IDSubTipoTrabajo & IDSubSubTipoTrabajo)
         txtQPrev.Text = "1"
         chkFacturable.Checked = Facturable

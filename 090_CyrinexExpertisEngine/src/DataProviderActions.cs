@@ -92,7 +92,10 @@ namespace Cyrinex.Expertis.Engine
         dpaMoveNext = GoNext, dpaMoveLast = GoLast, dpaMoveTo = GoRecord,
         // The vineyards' diagram (005 BdgDgrmFinca): a new record, and the record shown again after its
         // changes are cancelled (as the resources diagram's Cancel).
-        dpaNewRecord = NewRecord, dpaResetFilter = Cancel
+        dpaNewRecord = NewRecord, dpaResetFilter = Cancel,
+        // The vineyard projects (005 BdgObraFinca): a project looked up by the filter given (selection),
+        // a new record (insert), and the record shown again after its edit or delete is undone.
+        selection = GoRecord, insert = NewRecord, undoEdit = Cancel, undoDelete = Cancel
 			}
 			#endregion
 }

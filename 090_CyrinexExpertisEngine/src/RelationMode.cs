@@ -83,6 +83,8 @@ namespace Cyrinex.Expertis.Engine
         // The deposits' screen's wines (005 BdgDeposito), linked to the deposit shown through IDDeposito.
         Child = ChildMode,
         // ... and the wines' traceability's wines of the deposit shown (005 BdgTrazabillidadVino).
-        R1 = ChildMode
+        R1 = ChildMode,
+        // ... and the vineyard projects' (005 BdgObraFinca) works and their resources, linked to the project shown.
+        Multiple = ChildMode
     }
 }

@@ -207,4 +207,6 @@ Public Enum RecordsState
     Reading = 9
     ' The wines' analyses along their traceability (005): the rows its query filled by code, shown (Filtering).
     Filtering = Saved
+    ' The vineyard projects (005): a project shown with no pending change (Selection).
+    Selection = Saved
 End Enum

@@ -969,6 +969,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         TrabajoElemental = tltTrabajoConcepto
         AjusteTrabajo = tltTrabajoConcepto
         Obsoleto = tltTrabajoConcepto
+        ' The vineyard projects' screen (005 BdgObraFinca): a heading with its breakdown (the works
+        ' its resources hang from), a cost line, a revision and an adjustment line.
+        TituloDescompuesto = tltTrabajo
+        LineaCosto = tltCapitulo
+        Revision = tltPorcentajeConcepto
+        Regularizacion = tltTrabajoConcepto
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2366,6 +2372,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Consignacion_Trabajo_Aceptado = omPorExpedicion
         ' The projects screen's (044) material billed by milestones (due dates).
         HitosdeFacturacion = omPorVencimientos
+        Hitos_de_Facturacion = omPorVencimientos
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2590,6 +2597,8 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         E7_Certificacion = otfPorUdsObra
         ' The rental screen's (003) work billed by its material (the rental's prices and material).
         TipoMaterial = otfPorAlquiler
+        ' The vineyard projects' screen (005): a job billed by its milestones (due dates).
+        PorHitosFacturacion = otfPorVencimientos
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
@@ -2709,6 +2718,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         Varios = ottfVarios
         ' The rental screen's (003) due dates of a rented material line.
         Alquiler = ottfMaterial
+        ' ... and the vineyard projects' screen (005): labour and expenses.
+        [MOD] = ottfMod
+        Gastos = ottfGasto
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
