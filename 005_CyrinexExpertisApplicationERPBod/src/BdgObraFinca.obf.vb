@@ -15,70 +15,55 @@ Partial Public Class BdgObraFinca
     ' Each grid's totals, as TotalesMaterialPrevisto and TotalesModPrevisto do for theirs:
     ' recalculated after every add, change or delete, rounded to mintRedondeoA decimals.
 
+    Private Function TotalColumna(ByVal grid As Cyrinex.Expertis.Engine.UI.Grid, ByVal columna As String) As Double
+        Return Global.Cyrinex.Expertis.Engine.Global.xRound(grid.GetTotal(grid.Columns(columna), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
+    End Function
+
+    ' A planned grid's four totals; its columns are named after its kind (ImpPrevCentroA, ImpPrevCentroVentaA, ...).
+    Private Sub TotalesPrevisto(ByVal grid As Cyrinex.Expertis.Engine.UI.Grid, ByVal clase As String)
+        Me.txtTotalPrev.Value = TotalColumna(grid, "ImpPrev" & clase & "A")
+        Me.txtTotalPrevVenta.Value = TotalColumna(grid, "ImpPrev" & clase & "VentaA")
+        Me.txtTotalReal.Value = TotalColumna(grid, "ImpReal" & clase & "A")
+        Me.txtTotalFacturado.Value = TotalColumna(grid, "ImpFact" & clase & "A")
+    End Sub
+
     Private Sub TotalesCentrosPrevisto(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridCentrosPrev.RecordAdded, GridCentrosPrev.RecordsDeleted, GridCentrosPrev.RecordUpdated
-        With Me.GridCentrosPrev
-            Me.txtTotalPrev.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpPrevCentroA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalPrevVenta.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpPrevCentroVentaA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalReal.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealCentroA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalFacturado.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpFactCentroA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        TotalesPrevisto(Me.GridCentrosPrev, "Centro")
     End Sub
 
     Private Sub TotalesGastosPrevisto(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridGastosPrev.RecordAdded, GridGastosPrev.RecordsDeleted, GridGastosPrev.RecordUpdated
-        With Me.GridGastosPrev
-            Me.txtTotalPrev.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpPrevGastoA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalPrevVenta.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpPrevGastoVentaA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalReal.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealGastoA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalFacturado.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpFactGastoA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        TotalesPrevisto(Me.GridGastosPrev, "Gasto")
     End Sub
 
     Private Sub TotalesVariosPrevisto(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridVariosPrev.RecordAdded, GridVariosPrev.RecordsDeleted, GridVariosPrev.RecordUpdated
-        With Me.GridVariosPrev
-            Me.txtTotalPrev.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpPrevVariosA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalPrevVenta.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpPrevVariosVentaA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalReal.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealVariosA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-            Me.txtTotalFacturado.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpFactVariosA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        TotalesPrevisto(Me.GridVariosPrev, "Varios")
     End Sub
 
     ' A control grid's total: the real amounts of the lines booked against the project.
 
     Private Sub TotalesMaterialControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMaterialControl.RecordAdded, GridMaterialControl.RecordsDeleted, GridMaterialControl.RecordUpdated
-        With Me.GridMaterialControl
-            Me.txtTotalControl.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealMatA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        Me.txtTotalControl.Value = TotalColumna(Me.GridMaterialControl, "ImpRealMatA")
     End Sub
 
     Private Sub TotalesMODControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridMODControl.RecordAdded, GridMODControl.RecordsDeleted, GridMODControl.RecordUpdated
-        With Me.GridMODControl
-            Me.txtTotalControl.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealModA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        Me.txtTotalControl.Value = TotalColumna(Me.GridMODControl, "ImpRealModA")
     End Sub
 
     Private Sub TotalesCentrosControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridCentroControl.RecordAdded, GridCentroControl.RecordsDeleted, GridCentroControl.RecordUpdated
-        With Me.GridCentroControl
-            Me.txtTotalControl.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealCentroA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        Me.txtTotalControl.Value = TotalColumna(Me.GridCentroControl, "ImpRealCentroA")
     End Sub
 
     Private Sub TotalesGastosControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridGastosControl.RecordAdded, GridGastosControl.RecordsDeleted, GridGastosControl.RecordUpdated
-        With Me.GridGastosControl
-            Me.txtTotalControl.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealGastoA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        Me.txtTotalControl.Value = TotalColumna(Me.GridGastosControl, "ImpRealGastoA")
     End Sub
 
     Private Sub TotalesVariosControl(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridVariosControl.RecordAdded, GridVariosControl.RecordsDeleted, GridVariosControl.RecordUpdated
-        With Me.GridVariosControl
-            Me.txtTotalControl.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpRealVariosA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        Me.txtTotalControl.Value = TotalColumna(Me.GridVariosControl, "ImpRealVariosA")
     End Sub
 
     ' The milestones' total: their due amounts.
     Private Sub TotalesHitos(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridVencimientos.RecordAdded, GridVencimientos.RecordsDeleted, GridVencimientos.RecordUpdated
-        With Me.GridVencimientos
-            Me.txtTotalVtoA.Value = Global.Cyrinex.Expertis.Engine.Global.xRound(.GetTotal(.Columns("ImpVencimientoA"), Janus.Windows.GridEX.AggregateFunction.Sum), mintRedondeoA)
-        End With
+        Me.txtTotalVtoA.Value = TotalColumna(Me.GridVencimientos, "ImpVencimientoA")
     End Sub
 
 #End Region
