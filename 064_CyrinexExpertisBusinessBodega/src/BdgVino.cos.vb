@@ -58,7 +58,7 @@ Partial Public Class BdgVino
         Return Nothing
     End Function
 
-    Private Shared Function VinosMarcados(ByVal dt As DataTable) As List(Of Guid)
+    Friend Shared Function VinosMarcados(ByVal dt As DataTable) As List(Of Guid)
         Return (From r As DataRow In dt.Rows Where Length(r("IDVino")) > 0 AndAlso Not r("IDVino").Equals(Guid.Empty) Select CType(r("IDVino"), Guid)).Distinct.ToList
     End Function
 

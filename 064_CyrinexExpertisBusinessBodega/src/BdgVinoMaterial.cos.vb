@@ -51,7 +51,7 @@ Partial Public Class BdgVinoMaterial
 
     ''' <summary>Each checked row's wine (rows without one, empty deposits, are passed over) gets the harvest's processing cost.</summary>
     <Task()> Public Shared Function CrearCosteVendimiaVinoAgrup(ByVal data As StCrearCosteVendimiaVinoAgrup, ByVal services As ServiceProvider) As Object
-        For Each IDVino As Guid In VinosDe(data.Vinos)
+        For Each IDVino As Guid In BdgVino.VinosMarcados(data.Vinos)
             CrearCosteVendimiaVino(New StCrearCosteVendimiaVino(data.Fecha, data.IDArticulo, data.CosteUnitario, CStr(data.Vendimia), IDVino), services)
         Next
         Return Nothing
@@ -59,7 +59,7 @@ Partial Public Class BdgVinoMaterial
 
     ''' <summary>The harvest cost lines of the item and harvest of the checked rows' wines are deleted.</summary>
     <Task()> Public Shared Sub BorrarCosteVendimiaVinoAgrup(ByVal data As StBorrarCosteVendimiaVinoAgrup, ByVal services As ServiceProvider)
-        Dim vinos As List(Of Guid) = VinosDe(data.Vinos)
+        Dim vinos As List(Of Guid) = BdgVino.VinosMarcados(data.Vinos)
         If vinos.Count = 0 Then Exit Sub
         Dim f As New Filter
         f.Add(New InListFilterItem("IDVino", vinos.Cast(Of Object).ToArray, FilterType.Guid))
@@ -92,10 +92,6 @@ Partial Public Class BdgVinoMaterial
     <Task()> Public Shared Function ListaArticulosCosteElaboracion(ByVal data As StListaArticulosCosteElaboracion, ByVal services As ServiceProvider) As DataTable
         Dim dt As DataTable = AdminData.GetData("tbBdgVinoMaterial", New StringFilterItem("Vendimia", CStr(data.Vendimia)), "IDArticulo")
         Return dt.DefaultView.ToTable(True, "IDArticulo")
-    End Function
-
-    Private Shared Function VinosDe(ByVal dt As DataTable) As List(Of Guid)
-        Return (From r As DataRow In dt.Rows Where Length(r("IDVino")) > 0 AndAlso Not r("IDVino").Equals(Guid.Empty) Select CType(r("IDVino"), Guid)).Distinct.ToList
     End Function
 
 End Class
