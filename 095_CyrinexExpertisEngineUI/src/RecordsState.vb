@@ -209,4 +209,6 @@ Public Enum RecordsState
     Filtering = Saved
     ' The vineyard projects (005): a project shown with no pending change (Selection).
     Selection = Saved
+    ' The deposits' query (005 BdgCIDepositos): opened, no query run yet (NoDefined).
+    NoDefined = Initialize
 End Enum
