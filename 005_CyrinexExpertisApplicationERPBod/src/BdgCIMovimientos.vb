@@ -18,11 +18,11 @@ Public Class BdgCIMovimientos
     End Sub
 
     Private Sub LoadEnums()
-        EnumData.PopulateValueList(GetType(Lornezo.Business.Bodega.TipoDeposito), Grid.Columns("TipoOrigen"))
-        EnumData.PopulateValueList(GetType(Lornezo.Business.Bodega.TipoDeposito), Grid.Columns("TipoDestino"))
+        EnumData.PopulateValueList(GetType(Business.Bodega.TipoDeposito), Grid.Columns("TipoOrigen"))
+        EnumData.PopulateValueList(GetType(Business.Bodega.TipoDeposito), Grid.Columns("TipoDestino"))
 
         ' A single EnumData instance is shared by both origin and destination combos.
-        Dim ed As EnumData = New EnumData(GetType(Lornezo.Business.Bodega.TipoDeposito))
+        Dim ed As EnumData = New EnumData(GetType(Business.Bodega.TipoDeposito))
         FwiTipoOrigen.DataSource = ed
         FwiTipoDestino.DataSource = ed
 
@@ -30,10 +30,10 @@ Public Class BdgCIMovimientos
 
         fwiMerma.DataSource = New EnumData("enumBoolean")
         ' Starts at NotDefined so no Merma filter applies until the user picks Yes or No.
-        fwiMerma.Value = Lornezo.Business.BusinessEnum.enumBoolean.NotDefined
+        fwiMerma.Value = Business.BusinessEnum.enumBoolean.NotDefined
 
         fwiAcumulaCoste.DataSource = New EnumData("enumBoolean")
-        fwiAcumulaCoste.Value = Lornezo.Business.BusinessEnum.enumBoolean.NotDefined
+        fwiAcumulaCoste.Value = Business.BusinessEnum.enumBoolean.NotDefined
 
         cbxActivo.DataSource = New EnumData("enumBoolean")
     End Sub
@@ -91,8 +91,8 @@ Public Class BdgCIMovimientos
         MyBase.OnFilterClearing(e)
         ' Runs after the base clear so these combos return to NotDefined, their "no filter" state,
         ' rather than staying unset.
-        fwiMerma.Value = Lornezo.Business.BusinessEnum.enumBoolean.NotDefined
-        fwiAcumulaCoste.Value = Lornezo.Business.BusinessEnum.enumBoolean.NotDefined
+        fwiMerma.Value = Business.BusinessEnum.enumBoolean.NotDefined
+        fwiAcumulaCoste.Value = Business.BusinessEnum.enumBoolean.NotDefined
     End Sub
 
 #End Region
@@ -174,7 +174,7 @@ Public Class BdgCIMovimientos
         ' filter takes in the whole day, e.g. 5 March 00:00:00 becomes 5 March 23:59:59. A time
         ' typed as exactly midnight is pushed forward the same way.
         If Length(FwiFechaH.Text) > 0 AndAlso Hour(FwiFechaH.Text) = 0 AndAlso Minute(FwiFechaH.Text) = 0 AndAlso Second(FwiFechaH.Text) = 0 Then
-            FwiFechaH.Text = New Date(Year(FwiFechaH.Text), Month(FwiFechaH.Text), Day(FwiFechaH.Text), 23, 59, 59)
+            FwiFechaH.Text = New Date(Year(FwiFechaH.Text), Month(FwiFechaH.Text), DateAndTime.Day(FwiFechaH.Text), 23, 59, 59)
         End If
     End Sub
 

@@ -38,13 +38,13 @@ Public Class BdgCIResultAnalisis
     e.Filter.Add("IDTipoOperacion", FilterOperator.Equal, Me.AdvIdTipoOp.Text, FilterType.String)
     ' Classification is filtered as a number, unlike the other code filters.
     e.Filter.Add("IdClasificacion", FilterOperator.Equal, Me.AdvIdClasifOp.Text, FilterType.Numeric)
-    ' Zero means no lower bound, so a range cannot start exactly at zero. Load and OnFilterCleared
-    ' put 0 here to turn the bound off.
-    If Me.NTxtValorDesde.Value <> 0 Then
+    ' Zero, or no value (as New leaves it until Load, and opening queries first), means no
+    ' lower bound, so a range cannot start exactly at zero. Load and OnFilterCleared put 0 here.
+    If Nz(Me.NTxtValorDesde.Value, 0) <> 0 Then
       e.Filter.Add("ValorNumerico", FilterOperator.GreaterThanOrEqual, Me.NTxtValorDesde.Value, FilterType.Numeric)
     End If
     ' Same rule for the upper bound: zero leaves values unlimited above.
-    If Me.NTxtValorHasta.Value <> 0 Then
+    If Nz(Me.NTxtValorHasta.Value, 0) <> 0 Then
       e.Filter.Add("ValorNumerico", FilterOperator.LessThanOrEqual, Me.NTxtValorHasta.Value, FilterType.Numeric)
     End If
   End Sub

@@ -446,7 +446,7 @@ Partial Public Class frmDesgloseCostes
         Me.GridCompras.EntityName = Nothing
         Me.GridCompras.Font = New System.Drawing.Font("Verdana", 8.25!)
         Me.GridCompras.Location = New System.Drawing.Point(0, 0)
-        Me.GridCompras.Name = "grdCompras"
+        Me.GridCompras.Name = "GridCompras"
         Me.GridCompras.PrimaryDataFields = Nothing
         Me.GridCompras.SecondaryDataFields = Nothing
         Me.GridCompras.Size = New System.Drawing.Size(711, 207)
@@ -480,7 +480,7 @@ Partial Public Class frmDesgloseCostes
         Me.GridElaboracion.GroupMode = Janus.Windows.GridEX.GroupMode.Collapsed
         Me.GridElaboracion.GroupTotals = Janus.Windows.GridEX.GroupTotals.Always
         Me.GridElaboracion.Location = New System.Drawing.Point(0, 0)
-        Me.GridElaboracion.Name = "grdElaboracion"
+        Me.GridElaboracion.Name = "GridElaboracion"
         Me.GridElaboracion.PrimaryDataFields = Nothing
         Me.GridElaboracion.SecondaryDataFields = Nothing
         Me.GridElaboracion.Size = New System.Drawing.Size(711, 207)

@@ -40,11 +40,11 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
-    ''' <summary>By default only the last analysis of each deposit and article lists.</summary>
+    ''' <summary>By default only the last analysis of each deposit and article lists (VA097: the racking O097's, db 97).</summary>
     <Test()> Public Sub ConsultaAnalisisVinoPorVariablesListaLosUltimos()
         Try
             Dim form As CIMnto = Consulta("BDGCIANALISISVINODET")
-            CollectionAssert.AreEquivalent(New String() {"VA079-2", "VA005-1"}, Valores(form, "", "NVinoAnalisis"))
+            CollectionAssert.AreEquivalent(New String() {"VA079-2", "VA005-1", "VA097"}, Valores(form, "", "NVinoAnalisis"))
         Finally
             Pantallas.Cerrar()
         End Try
