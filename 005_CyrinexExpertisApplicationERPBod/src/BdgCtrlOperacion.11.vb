@@ -168,7 +168,7 @@ Partial Public Class BdgCtrlOperacion
             If (Not dttDepositos Is Nothing AndAlso dttDepositos.Rows.Count > 0) Then
                 ' Every destination tank row is sent for checking. A non-empty result lists
                 ' the tanks that already hold wine, and the user must confirm mixing.
-                strDepositosConVino = ExpertisApp.ExecuteTask(Of DataTable, String)(AddressOf BdgOperacion.ValidaMezclaVino, dttDepositos)
+                strDepositosConVino = ExpertisApp.ExecuteTask(Of DataTable, String)(AddressOf Business.Bodega.BdgOperacion.ValidaMezclaVino, dttDepositos)
                 If Engine.Global.Length(strDepositosConVino) > 0 Then
                     If ExpertisApp.GenerateMessage("Los siguientes Depósitos '|' tienen Vino. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information, strDepositosConVino) = DialogResult.No Then
                         Resultado = False

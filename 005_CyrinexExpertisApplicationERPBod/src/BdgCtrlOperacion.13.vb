@@ -214,10 +214,10 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles AdvIDTipoOperacion.Val
             Dim inputData As New BusinessData(Me.mCurrentRow)
             Select Case Me.ClaseOperacion
                 Case BdgClaseOperacion.Plan
-                    Dim bEntity As New BdgOperacionPlan
+                    Dim bEntity As New Business.Negocio.BdgOperacionPlan
                     inputData = bEntity.ApplyBusinessRule(ColumnName, Me.mCurrentRow(ColumnName), inputData, outputData)
                 Case BdgClaseOperacion.Real
-                    Dim bEntity As New BdgOperacion
+                    Dim bEntity As New Business.Bodega.BdgOperacion
                     inputData = bEntity.ApplyBusinessRule(ColumnName, Me.mCurrentRow(ColumnName), inputData, outputData)
             End Select
 

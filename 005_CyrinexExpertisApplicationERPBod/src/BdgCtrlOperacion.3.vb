@@ -285,7 +285,7 @@ Partial Public Class BdgCtrlOperacion
           Dim vArticulo As String = CStr(frmCambioArtLote.AdvNuevoArticulo.Value)
           ' For purchase consumption the new article is read from the combo box instead of the
           ' lookup.
-          If frmCambioArtLote.TipoMovimiento = Lornezo.Business.Bodega.TipoMovimiento.ConsumoCompras Then
+          If frmCambioArtLote.TipoMovimiento = Business.Bodega.TipoMovimiento.DesplazamientoVino Then
             vArticulo = CStr(frmCambioArtLote.cbxNuevoArticulo.Value)
           End If
           Dim vLote As String = frmCambioArtLote.txtNuevoLote.Text

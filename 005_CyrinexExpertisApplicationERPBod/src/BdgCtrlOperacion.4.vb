@@ -128,14 +128,14 @@ Partial Public Class BdgCtrlOperacion
         If (NtbTotalPendiente.Value <> 0 And NtbTotalOrigen.Value > 0) Then
             ' Concatenating PorcMermaMaxima with an empty string passes a null value as an
             ' empty string.
-            Dim datos As New BdgOperacion.dataAplicarRulesMermaOperacion(
+            Dim datos As New Business.Bodega.BdgOperacion.dataAplicarRulesMermaOperacion(
                 AdvIDTipoOperacion.SelectedRow()("PermitirMerma"),
                 AdvIDTipoOperacion.SelectedRow()("PorcMermaMaxima") & String.Empty,
                 NtbTotalPendiente.Value,
                 NtbTotalOrigen.Value, NtbTotalDestino.Value)
 
             ' Validación de la Merma
-            result = ExpertisApp.ExecuteTask(Of BdgOperacion.dataAplicarRulesMermaOperacion, Boolean)(AddressOf BdgOperacion.ValidarMermaOperacion, datos)
+            result = ExpertisApp.ExecuteTask(Of Business.Bodega.BdgOperacion.dataAplicarRulesMermaOperacion, Boolean)(AddressOf Business.Bodega.BdgOperacion.ValidarMermaOperacion, datos)
             If result = False Then
                 ' The | placeholder takes PorcMermaMaxima formatted with two decimals. Nothing
                 ' is distributed when validation fails.

@@ -183,7 +183,7 @@ Partial Public Class BdgCtrlOperacion
 
             Return Not ExpertisApp.ExecuteTask(Of ProcesoBdgOperacion.StValidarFechaOperacion, Boolean)(AddressOf ProcesoBdgOperacion.ValidarFechaOperacion, StArgs)
         Else
-            ExpertisApp.GenerateMessage("Debe indicar una Fecha en el {0}.", , , IIf(Grid.Name = Me.GrdOperacionOrigen.Name, ExpertisApp.Traslate("Origen"), ExpertisApp.Traslate("Destino")))
+            ExpertisApp.GenerateMessage("Debe indicar una Fecha en el {0}.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, IIf(Grid.Name = Me.GrdOperacionOrigen.Name, ExpertisApp.Traslate("Origen"), ExpertisApp.Traslate("Destino")))
             Return True
         End If
 

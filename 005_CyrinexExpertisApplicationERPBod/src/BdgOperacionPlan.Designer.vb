@@ -59,7 +59,7 @@ Partial Class BdgOperacionPlan
         '
         'BdgCtrlOperacion1
         '
-        Me.BdgCtrlOperacion1.ClaseOperacion = Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Ninguna
+        Me.BdgCtrlOperacion1.ClaseOperacion = Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Previsto
         Me.BdgCtrlOperacion1.CurrentData = Nothing
         Me.BdgCtrlOperacion1.CurrentRow = Nothing
         Me.BdgCtrlOperacion1.Dock = System.Windows.Forms.DockStyle.Fill

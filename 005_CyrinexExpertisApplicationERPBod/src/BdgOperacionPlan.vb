@@ -31,7 +31,7 @@ Public Class BdgOperacionPlan
     Private Sub BdgOperacionPlan_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Requeries on reactivation only while browsing an existing record, so that changes made
         ' in other forms show up.
-        If Me.RecordsState = Engine.UI.RecordsState.Filter AndAlso Not IsNothing(Me.CurrentRow) Then
+        If Me.RecordsState = Engine.UI.RecordsState.Navigation AndAlso Not IsNothing(Me.CurrentRow) Then
             Me.Requery.InvokeOnClick()
         End If
     End Sub

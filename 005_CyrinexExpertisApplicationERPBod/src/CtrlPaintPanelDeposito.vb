@@ -118,7 +118,7 @@ Partial Public Class CtrlPaintPanelDeposito
 
         Dim mFiltroOp As New Filter(FilterUnionOperator.And)
         mFiltroOp.Add(New NumberFilterItem("TipoMovimiento", 0)) 'Traslado
-        mdtTipoOperacion = New BdgTipoOperacion().Filter(mFiltroOp, Nothing, Nothing)
+        mdtTipoOperacion = New Business.Bodega.BdgTipoOperacion().Filter(mFiltroOp, Nothing, Nothing)
         ' When no transfer types are found, the operation submenus are left unchanged.
         If Not mdtTipoOperacion Is Nothing AndAlso mdtTipoOperacion.Rows.Count > 0 Then
             AddMenuOperacionesPrevistas(MnuDeposito)

@@ -98,7 +98,7 @@ Module EnviarDeposito_GraficoAGrid
                                 View = OPERACION_REAL.View_OperacionVinoDestino
                         End Select
                 End Select
-                CType(oGridDestino, GridBase).DataSource = (New DataEngine).Filter(View, New NoRowsFilterItem)
+                CType(oGridDestino, GridBase).DataSource = (New Engine.BE.DataEngine).Filter(View, New NoRowsFilterItem)
             End If
 
             CType(oGridDestino, GridEX).MoveToNewRecord()
@@ -139,7 +139,7 @@ Module EnviarDeposito_GraficoAGrid
     ''' </summary>
     Public Function BuscarControlPadreOperacion(ByVal c As Control) As BdgCtrlOperacion
         If Not (c Is Nothing) AndAlso Not (c.Parent Is Nothing) Then
-            If TypeOf c.Parent Is BdgCtrlOperacion OrElse TypeOf c.Parent Is BdgCtrlOperacionGrafico Then
+            If TypeOf c.Parent Is BdgCtrlOperacion Then
                 Return DirectCast(c.Parent, BdgCtrlOperacion)
             Else
                 Return BuscarControlPadreOperacion(c.Parent)

@@ -7,14 +7,14 @@ Imports Cyrinex.Expertis.Business.Negocio
 Imports Cyrinex.Expertis.Engine.UI
 
 Public Class frmCambioArticulo
-    Dim TipoMov As TipoMovimiento
+    Dim TipoMov As Cyrinex.Expertis.Business.Bodega.TipoMovimiento
     Dim mblnUsarBarricaComoLote As Boolean
 
-    Public Property TipoMovimiento() As TipoMovimiento
+    Public Property TipoMovimiento() As Cyrinex.Expertis.Business.Bodega.TipoMovimiento
         Get
             Return TipoMov
         End Get
-        Set(ByVal value As TipoMovimiento)
+        Set(ByVal value As Cyrinex.Expertis.Business.Bodega.TipoMovimiento)
             TipoMov = value
         End Set
     End Property

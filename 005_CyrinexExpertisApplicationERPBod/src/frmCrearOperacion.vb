@@ -199,7 +199,7 @@ Public Class frmCrearOperacion
         Dim objEnum As New EnumData(EnumBdgEnums.BdgTipoDeposito)
         If objFilter.Count > 0 Then
             'Recupero los depósitos para luego obtener su tipo
-            Dim objDatos As DataTable = New BdgDeposito().Filter(objFilter)
+            Dim objDatos As DataTable = New Business.Bodega.BdgDeposito().Filter(objFilter)
             If objDatos.Rows.Count > 0 Then
                 Dim strDepositoOrigen As String = String.Empty
                 If Length(Me.mIDDepositoOrigen) > 0 Then
@@ -249,7 +249,7 @@ Public Class frmCrearOperacion
             objMvtFilter.Add(New NumberFilterItem("TipoMovimiento", FilterOperator.NotEqual, BdgTipoMovimiento.VueltaFabricacion))
             objOpFilter.Add(objMvtFilter)
         End If
-        Dim objTiposOp As DataTable = New BdgTipoOperacion().Filter(objOpFilter)
+        Dim objTiposOp As DataTable = New Business.Bodega.BdgTipoOperacion().Filter(objOpFilter)
         Me.cbxTipoOperacion.DataSource = objTiposOp
         If Length(Me.mTipoOperacion) > 0 Then Me.cbxTipoOperacion.Value = Me.mTipoOperacion
     End Sub

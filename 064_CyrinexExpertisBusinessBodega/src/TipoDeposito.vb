@@ -4,4 +4,6 @@ Public Enum TipoDeposito
     Barrica = 1
     Jaulon = 2
     Botellero = 3
+    ' The operation control's (005 BdgCtrlOperacion) name for a barrel deposit.
+    Barricas = Barrica
 End Enum

@@ -18,4 +18,14 @@ Public Enum TipoMovimiento
     RecepcionProd = 9
     Traslado = 10
     OrdenAlmacen = 11
+    ' The operation control's (005 BdgCtrlOperacion) names: an unload (Descarga) and a consumption
+    ' (Consumo) take wine out with no destination; a production (Produccion) is a receipt of
+    ' production; an exit (Salida), whose destination wine is picked from those held, and a trace
+    ' movement (Traza, Trazabilidad), whose origin and destination need not match, are kinds of their own.
+    Descarga = SinDestino
+    Consumo = SinDestino
+    Produccion = RecepcionProd
+    Salida = 12
+    Traza = 13
+    Trazabilidad = Traza
 End Enum

@@ -85,6 +85,9 @@ namespace Cyrinex.Expertis.Engine
         // ... and the wines' traceability's wines of the deposit shown (005 BdgTrazabillidadVino).
         R1 = ChildMode,
         // ... and the vineyard projects' (005 BdgObraFinca) works and their resources, linked to the project shown.
-        Multiple = ChildMode
+        Multiple = ChildMode,
+        // ... and the operation control's (005 BdgCtrlOperacion) lines of the wines, their lots and analyses,
+        // linked to the operation shown through its number and read once it is saved (IsNotNew).
+        IsNotNew = ChildMode
     }
 }

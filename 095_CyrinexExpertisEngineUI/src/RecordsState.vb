@@ -211,4 +211,10 @@ Public Enum RecordsState
     Selection = Saved
     ' The deposits' query (005 BdgCIDepositos): opened, no query run yet (NoDefined).
     NoDefined = Initialize
+    ' The operation control (005 BdgCtrlOperacion): a record shown with no pending change (DataChanged,
+    ' which a lot edit turns into Modified; Synchronized, in which a destination may be changed) and a
+    ' new record (Insert).
+    DataChanged = Saved
+    Synchronized = Saved
+    Insert = [New]
 End Enum

@@ -23,7 +23,7 @@ Public NotInheritable Class Pantallas
 
     ''' <summary>The values of a column of the grid's rows, as text.</summary>
     Public Shared Function Columna(ByVal grid As Janus.Windows.GridEX.GridEX, ByVal clave As String) As List(Of String)
-        Return (From i As Integer In Enumerable.Range(0, grid.RowCount) Select CStr(grid.GetRow(i).Cells(clave).Value)).ToList()
+        Return (From i As Integer In Enumerable.Range(0, grid.RowCount) Select CStr(grid.GetRow(i).Cells(clave).Value & String.Empty)).ToList()
     End Function
 
     ''' <summary>The index of the grid's row whose column holds this value.</summary>

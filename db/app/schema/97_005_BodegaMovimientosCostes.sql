@@ -75,14 +75,17 @@ LEFT JOIN "tbBdgNave" n ON n."IDCentro" = c."IDCentro" AND c."NOperacion" IS NUL
 LEFT JOIN LATERAL (SELECT max(nh."FechaDesde") AS "FechaDesde" FROM "tbBdgNaveHist" nh
                     WHERE nh."IDNave" = n."IDNave" AND nh."FechaHasta" = c."Fecha") h ON true;
 
--- A wine's other costs (064 BdgVinoVarios): by kind, fixed (TipoCosteFV 0) or variable, and whether fiscal.
+-- A wine's other costs (064 BdgVinoVarios, charged by the operations): the sundry, its quantity and rate, by kind,
+-- fixed (TipoCosteFV 0) or variable, and whether fiscal; the amount is the quantity by the rate.
 CREATE TABLE IF NOT EXISTS "tbBdgVinoVarios" (
     "IDVinoVarios" uuid NOT NULL PRIMARY KEY,
     "IDVino" uuid,
     "NOperacion" varchar(25),
     "IDVarios" varchar(25),
     "Fecha" timestamp,
-    "Importe" double precision DEFAULT 0,
+    "Cantidad" double precision DEFAULT 0,
+    "Tasa" double precision DEFAULT 0,
+    "ImputarCoste" boolean DEFAULT true,
     "TipoCosteFV" integer DEFAULT 0,
     "Fiscal" boolean DEFAULT true,
     "FechaCreacionAudi" timestamp,
@@ -91,7 +94,7 @@ CREATE TABLE IF NOT EXISTS "tbBdgVinoVarios" (
 );
 
 CREATE OR REPLACE VIEW "frmBdgOperacionVarios" AS
-SELECT * FROM "tbBdgVinoVarios";
+SELECT *, "Cantidad" * "Tasa" AS "Importe" FROM "tbBdgVinoVarios";
 
 CREATE OR REPLACE VIEW "NegBdgCosteCompraVino" AS
 SELECT l."IDLinea", l."IDVino", e."NEntrada", e."Fecha", l."Cantidad", coalesce(e."Precio", 0) AS "Precio",

@@ -3,4 +3,3 @@
 SELECT standin.seed_program('Bodega', 'Análisis', 'BDGCIRESULTANALISISOP', 'Resultados de Análisis de Operaciones', 'Expertis.Application.ERP.Bodega', 'Cyrinex.Expertis.Application.ERP.Bodega.BdgCIResultAnalisis');
 SELECT standin.seed_program('Bodega', 'Operaciones', 'BDGCIMOVIMIENTOS', 'Movimientos de Vino', 'Expertis.Application.ERP.Bodega', 'Cyrinex.Expertis.Application.ERP.Bodega.BdgCIMovimientos');
 SELECT standin.seed_program('Bodega', 'Costes', 'BDGCOSTE', 'Desglose de Costes', 'Expertis.Application.ERP.Bodega', 'Cyrinex.Expertis.Application.ERP.Bodega.frmDesgloseCostes');
-SELECT standin.seed_entity('BdgVinoVarios', 'tbBdgVinoVarios', 'Cyrinex.Expertis.Business.Bodega.BdgVinoVarios', 'Expertis.Business.Bodega', NULL, '{IDVinoVarios}', '{IDVino,IDVarios,Importe}');

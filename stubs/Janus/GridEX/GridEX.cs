@@ -1846,6 +1846,9 @@ namespace Janus.Windows.GridEX
             // current row doesn't change then, so no change of selection is told
             internal bool creatingHandle;
             protected override void OnHandleCreated(EventArgs e) { creatingHandle = true; try { base.OnHandleCreated(e); } finally { creatingHandle = false; } }
+            // Mono's grid paints at once when a rebuild of its columns, adding them one by one to bound rows,
+            // shows or hides its scroll bars, and reads columns not added yet: that paint waits for the rebuild's end.
+            protected override void OnPaint(PaintEventArgs e) { if (owner.updating > 0) { Invalidate(); return; } base.OnPaint(e); }
             protected override bool SetCurrentCellAddressCore(int columnIndex, int rowIndex, bool setAnchorCellAddress, bool validateCurrentCell, bool throughMouseClick)
             {
                 if (!owner.BeforeCurrentCellChange(CurrentCellAddress.Y, rowIndex)) return false;

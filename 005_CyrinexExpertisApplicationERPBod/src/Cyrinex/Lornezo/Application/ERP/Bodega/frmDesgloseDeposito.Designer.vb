@@ -27,9 +27,9 @@ Partial Class frmDesgloseDeposito
         Me.components = New System.ComponentModel.Container
         Dim grdVinos_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDesgloseDeposito))
-        Me.grdVinos = New Cyrinex.Lornezo.Engine.UI.GridBase
+        Me.grdVinos = New Cyrinex.Expertis.Engine.UI.GridBase
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
-        Me.PaintPanel = New Cyrinex.Lornezo.Application.ERP.Bodega.PaintPanel
+        Me.PaintPanel = New Cyrinex.Expertis.Application.ERP.Bodega.PaintPanel
         CType(Me.grdVinos, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
@@ -101,8 +101,8 @@ Partial Class frmDesgloseDeposito
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents grdVinos As Cyrinex.Lornezo.Engine.UI.GridBase
-    Friend WithEvents PaintPanel As Cyrinex.Lornezo.Application.ERP.Bodega.PaintPanel
+    Friend WithEvents grdVinos As Cyrinex.Expertis.Engine.UI.GridBase
+    Friend WithEvents PaintPanel As Cyrinex.Expertis.Application.ERP.Bodega.PaintPanel
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
 End Class
 End Namespace

@@ -104,7 +104,7 @@ Public Class frmDesgloseDeposito
         If ((composiciones IsNot Nothing) AndAlso (composiciones.Rows.Count > 0)) = True Then
             Dim volumenes(-1) As Volumen
 
-            Dim negArticulo As New Business.Negocio.Articulo
+            Dim negArticulo As New Cyrinex.Expertis.Business.Negocio.Articulo
             ' Layers are ordered by raw Cantidad, largest first, not by net quantity.
             Dim comp = (From c As DataRow In composiciones
                         Order By c("Cantidad") Descending
