@@ -468,6 +468,11 @@ namespace Cyrinex.Expertis.Engine.BE
             {
                 if (ud.Data != null)
                 {
+                    // The entity's business object saves all of its tables in the package at once (e.g. the
+                    // operation's origin and destination grids, both OperacionVino): the other UpdatedData of
+                    // the same entity are linked to the parent first, or their new rows are saved unlinked.
+                    foreach (UpdatedData other in updateDataObject.UpdateDataInfo)
+                        if (other != ud && other.Data != null && other.EntityName == ud.EntityName) this.LinkChildRowsToParent(package, other, parentRow);
                     UpdateAddedAndModifiedRows(package, businessObjects[ud.EntityName], ud, parentRow, context.Services);
                 }
             }

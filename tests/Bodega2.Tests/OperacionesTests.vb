@@ -52,4 +52,41 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A new racking (B098PAN, 98_005_BodegaOperacionPantalla) typed on BDGOPERCN: the origin line D098P
+    ''' takes its wine T98P (600 l), the destination D098Q (empty) takes the 600 l; saved, both lines bear the
+    ''' operation's number, the new wine stands in D098Q made of T98P, and D098P is left empty.
+    ''' </summary>
+    <Test()> Public Sub OperacionNuevaLlevaElVinoDelOrigenAlDestino()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGOPERCN"), SimpleMnto)
+        Try
+            Dim ctrl As Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacion = Pantallas.Control(Of Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacion)(form, "BdgCtrlOperacion1")
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "NewRow"))
+            Dim tipo As AdvSearch = Pantallas.Control(Of AdvSearch)(form, "AdvIDTipoOperacion")
+            tipo.Text = "B098PAN"
+            Pantallas.SinMensajes(Sub() Pantallas.Salir(tipo))
+            form.CurrentRow("Fecha") = New Date(2026, 3, 2, 10, 0, 0)
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(ctrl.GridOrigen, -1, "IDDeposito", "D098P"))
+            Dim origen As DataRow = CType(ctrl.GridOrigen.DataSource, DataTable).Rows(0)
+            Assert.AreEqual(New Guid("c0980000-0000-0000-0000-0000000000a1"), origen("IDVino"))
+            Assert.AreEqual("T98P", origen("Lote"))
+            Assert.AreEqual(600, CDbl(origen("Cantidad")))
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(ctrl.GridDestino, -1, "IDDeposito", "D098Q"))
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(ctrl.GridDestino, 0, "Cantidad", "600"))
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
+
+            Dim destino As DataRow = CType(ctrl.GridDestino.DataSource, DataTable).Rows(0)
+            ' Both lines, origin and destination, are saved under the operation's number.
+            Dim lineas As DataTable = New DataEngine().Filter("tbBdgOperacionVino", New StringFilterItem("NOperacion", form.CurrentRow("NOperacion")))
+            CollectionAssert.AreEquivalent(New String() {"D098P", "D098Q"}, (From r As DataRow In lineas.Rows Select CStr(r("IDDeposito"))).ToList())
+            Assert.AreEqual(600, CDbl(New BdgDepositoVino().SelOnPrimaryKey("D098Q", destino("IDVino")).Rows(0)("Cantidad")))
+            Assert.AreEqual(600, CDbl(New BdgDeposito().SelOnPrimaryKey("D098Q").Rows(0)("Ocupacion")))
+            Dim estructura As DataTable = New DataEngine().Filter("tbBdgVinoEstructura", New GuidFilterItem("IDVino", destino("IDVino")))
+            Assert.AreEqual(origen("IDVino"), estructura.Rows(0)("IDVinoComponente"))
+            Assert.AreEqual(0, CDbl(New BdgDeposito().SelOnPrimaryKey("D098P").Rows(0)("Ocupacion")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
