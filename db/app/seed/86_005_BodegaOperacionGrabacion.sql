@@ -46,6 +46,12 @@ VALUES ('D086D', 'c0860000-0000-0000-0000-000000000003', 30) ON CONFLICT DO NOTH
 UPDATE tbarticuloalmacen SET stockfisico = 180 WHERE idarticulo = 'V086-VINO' AND idalmacen = 'A086';
 INSERT INTO tbarticuloalmacenlote (idarticulo, idalmacen, lote, ubicacion, stockfisico)
 VALUES ('V086-VINO', 'A086', 'L86C', 'D086D', 30) ON CONFLICT DO NOTHING;
+UPDATE tbmaestroarticulo SET precioestandara = 1 WHERE idarticulo = 'V086-VINO';
+-- The lots' stock came in by these movements (the stock's history, which the inventory closings read).
+INSERT INTO tbhistoricomovimiento (idlineamovimiento, idmovimiento, idarticulo, idalmacen, fechadocumento, idtipomovimiento, cantidad, documento, lote, ubicacion) VALUES
+    (908601, 908601, 'V086-VINO', 'A086', '2025-10-01', 1, 100, 'E086', 'L86A', 'D086A'),
+    (908602, 908601, 'V086-VINO', 'A086', '2025-10-01', 1, 50, 'E086', 'L86B', 'D086B'),
+    (908603, 908603, 'V086-VINO', 'A086', '2025-10-02', 1, 30, 'E086', 'L86C', 'D086D') ON CONFLICT DO NOTHING;
 INSERT INTO tbbdgoperacion (noperacion, fecha, idtipooperacion) VALUES ('OP086', '2025-10-02', 'T086') ON CONFLICT DO NOTHING;
 INSERT INTO tbbdgoperacionvino (idlineaoperacionvino, noperacion, destino, idvino, iddeposito, idarticulo, lote, idalmacen, cantidad)
 VALUES ('c0860000-0000-0000-0000-0000000000a3', 'OP086', true, 'c0860000-0000-0000-0000-000000000003', 'D086D', 'V086-VINO', 'L86C', 'A086', 30)
