@@ -309,7 +309,6 @@ Public Class BdgCIOperacionesPlan
         cbxOcupacion.DataSource = New Engine.UI.EnumData("enumConVino")
         cbxOcupacionDest.DataSource = New Engine.UI.EnumData("enumConVino")
         cmbEstadoPlan.DataSource = New Engine.UI.EnumData("BdgEstadoOperacionPlan")
-        cmbEstadoPlan.DataSource = New Engine.UI.EnumData("BdgEstadoOperacionPlan")
         cmbEstadoPlanDistinto.DataSource = New Engine.UI.EnumData("BdgEstadoOperacionPlan")
         ' By default the query lists planned operations and leaves out closed ones.
         cmbEstadoPlan.Value = BdgEstadoOperacionPlan.Planificado
@@ -437,10 +436,10 @@ Public Class BdgCIOperacionesPlan
         ' One Confirmado row among the checked records rejects the whole batch; no state change is
         ' sent.
         If CheckNoConfirmadas() Then
-            Dim params As New BdgOperacionPlan.stCambioEstadoPlan
+            Dim params As New Business.Negocio.BdgOperacionPlan.stCambioEstadoPlan
             params.Operaciones = Me.CheckedRecords
             params.NuevoEstado = enumEstado
-            params = ExpertisApp.ExecuteTask(Of BdgOperacionPlan.stCambioEstadoPlan, BdgOperacionPlan.stCambioEstadoPlan)(AddressOf BdgOperacionPlan.CambioEstadoPlan, params)
+            params = ExpertisApp.ExecuteTask(Of Business.Negocio.BdgOperacionPlan.stCambioEstadoPlan, Business.Negocio.BdgOperacionPlan.stCambioEstadoPlan)(AddressOf Business.Negocio.BdgOperacionPlan.CambioEstadoPlan, params)
 
             ' The grid is only unchecked and queried again when every operation changed state.
             ' Otherwise the checks stay so the user can act on the listed elements.

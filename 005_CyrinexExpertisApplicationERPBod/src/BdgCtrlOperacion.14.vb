@@ -112,8 +112,9 @@ Partial Public Class BdgCtrlOperacion
             ' too.
             If Not AbrirFormulario AndAlso MensajeOpGenerada Then ExpertisApp.GenerateMessage(strMsg, MessageBoxButtons.OK, MessageBoxIcon.Information, strNOperacion)
 
-            ' Appending String.Empty turns a null operation number into an empty string.
-            RaiseEvent RefrescarFormulario(CurrentRow(FieldNOperacion) & String.Empty)
+            ' Appending String.Empty turns a null operation number into an empty string; a control that
+            ' shows no operation (confirmed from a query's row) passes an empty one.
+            RaiseEvent RefrescarFormulario(If(CurrentRow Is Nothing, String.Empty, CurrentRow(FieldNOperacion) & String.Empty))
         End If
 
     End Sub

@@ -230,4 +230,9 @@ Partial Public Class BdgCtrlOperacion
 
 #End Region
 
+    ''' <summary>Lets a derived control tell its screen that the operation shown was saved.</summary>
+    Protected Sub OnRefrescarFormulario(ByVal NOperacion As String)
+        RaiseEvent RefrescarFormulario(NOperacion)
+    End Sub
+
 End Class

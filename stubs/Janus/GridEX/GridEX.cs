@@ -1274,9 +1274,11 @@ namespace Janus.Windows.GridEX
             dgv.RowValidating += Dgv_RowValidating;
             dgv.UserAddedRow += Dgv_UserAddedRow;
             dgv.UserDeletingRow += Dgv_UserDeletingRow;
+            // rows dropped while the columns are rebuilt (a column's value list or edit type set) are no change of
+            // selection, as in Janus;
             // while the current cell moves, the change of selection is told once the move is done (a handler may
             // change the columns, which the move still reads)
-            dgv.SelectionChanged += (s, e) => { if (binding || dgv.creatingHandle) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else OnSelectionChanged(EventArgs.Empty); };
+            dgv.SelectionChanged += (s, e) => { if (binding || dgv.creatingHandle || updating > 0) return; if (dgv.changingCell > 0) dgv.selectionPending = true; else OnSelectionChanged(EventArgs.Empty); };
             dgv.CurrentCellChanged += Dgv_CurrentCellChanged;
             dgv.RowPrePaint += Dgv_RowPrePaint;
             dgv.CellFormatting += Dgv_CellFormatting;
