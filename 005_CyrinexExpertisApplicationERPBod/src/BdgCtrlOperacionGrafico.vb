@@ -119,7 +119,7 @@ Public Class BdgCtrlOperacionGrafico
     ''' Saves the shown operation in one transaction, as the proposal process saves its own: the header
     ''' through its entity, then the changed lines of each grid, tied to it by the operation number,
     ''' and shows it again as saved.
-    ''' Origin and destination lines are one entity, so they go as one table. Then the screen is told.
+    ''' Then the screen is told.
     ''' </summary>
     Protected Overrides Sub GuardarDatos()
         If Me.CurrentRow Is Nothing Then Exit Sub
@@ -128,16 +128,8 @@ Public Class BdgCtrlOperacionGrafico
         ud.EntityName = Me.Entidad(0)
         ud.Data = Me.CurrentData
         ud.CreateTransaction = True
-        Dim dtVino As DataTable = Cambios(GrdOperacionOrigen)
-        Dim dtDestino As DataTable = Cambios(GrdOperacionDestino)
-        If dtVino Is Nothing Then
-            dtVino = dtDestino
-        ElseIf Not dtDestino Is Nothing Then
-            dtVino.Merge(dtDestino)
-        End If
-        Me.AddLineas(ud, Me.Entidad(1), dtVino)
         Dim grids() As Grid = Me.GridsLineas()
-        For i As Integer = 3 To grids.Length - 1
+        For i As Integer = 1 To grids.Length - 1
             Me.AddLineas(ud, Me.Entidad(i), Cambios(grids(i)))
         Next
         Call New DataEngine().Update(ud, Nothing)

@@ -364,10 +364,8 @@ Public Class PrcPropuestaOperacion
         ud.EntityName = n.Operacion
         ud.Data = p.OperacionCabecera
         ud.CreateTransaction = True
-        ' Origin and destination lines are one entity: saved as one table, so that all take the number.
-        Dim dtVino As DataTable = p.OperacionVinoOrigen.Copy
-        dtVino.Merge(p.OperacionVinoDestino)
-        AddSiFilas(ud, n, n.OperacionVino, dtVino)
+        AddSiFilas(ud, n, n.OperacionVino, p.OperacionVinoOrigen)
+        AddSiFilas(ud, n, n.OperacionVino, p.OperacionVinoDestino)
         AddSiFilas(ud, n, n.OperacionMaterial, p.OperacionMaterial)
         AddSiFilas(ud, n, n.OperacionMaterialLote, p.OperacionMaterialLotes)
         AddSiFilas(ud, n, n.OperacionMOD, p.OperacionMOD)
