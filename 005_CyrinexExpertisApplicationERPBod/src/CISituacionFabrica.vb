@@ -156,7 +156,7 @@ Public Class CISituacionFabrica
         Dim dt As DataTable
 
         objFilter.Add(New BooleanFilterItem("RequiereOF", True))
-        dt = New BdgTipoOperacion().Filter(objFilter)
+        dt = New Cyrinex.Expertis.Business.Bodega.BdgTipoOperacion().Filter(objFilter)
 
         ' Each combo gets its own copy, so the filter combo and the operation combo are not
         ' bound to the same DataTable.
@@ -666,7 +666,7 @@ Public Class CISituacionFabrica
         If Not result Is Nothing AndAlso Not result.lstPropuestas Is Nothing AndAlso Not result.lstPropuestas.First Is Nothing Then
             Me.BdgCtrlOperacionGraficoReal.GetDatosPropuestaOperacion(result.lstPropuestas.First)
 
-            Me.GeneralPanelAdicional.SeleccionarPanel(Me.MyAdditionalPanel, "Configurador de Operaciones Reales", True)
+            GeneralPanelAdicional.SeleccionarPanel(Me.MyAdditionalPanel, "Configurador de Operaciones Reales", True)
         End If
         ' The re-query shows the order with the lots just written. It also clears every check
         ' mark on the grid.
@@ -688,7 +688,8 @@ Public Class CISituacionFabrica
             Me.pnlReales.Name = "pnlReales"
             Me.pnlReales.Size = New System.Drawing.Size(200, 100)
             Me.pnlReales.TabIndex = 1
-            Me.BdgCtrlOperacionGraficoReal.ClaseOperacion = Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.RetiradaMaterialVino
+            ' The real operations' class: RetiradaMaterialVino gave the control no entities or field names.
+            Me.BdgCtrlOperacionGraficoReal.ClaseOperacion = Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Real
             Me.BdgCtrlOperacionGraficoReal.CurrentData = Nothing
             Me.BdgCtrlOperacionGraficoReal.CurrentRow = Nothing
             Me.BdgCtrlOperacionGraficoReal.Dock = System.Windows.Forms.DockStyle.Fill

@@ -35,4 +35,6 @@ Public Enum CheckFieldType
     Unknown = Numeric
     Cantidad = Numeric
     EditBox = Numeric
+    ' ... and the winery's factory situation (005): the quantity made (Currency).
+    Currency = Numeric
 End Enum

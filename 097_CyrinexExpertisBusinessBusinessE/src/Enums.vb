@@ -2175,6 +2175,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         enumofTerminado = ofeTerminada
         EnEjecucion = ofeIniciada
         Pendiente_Planificar = Pendiente
+        ' The winery's factory situation (005 CISituacionFabrica): an order started, one released to
+        ' production, one whose series are assigned (made, so no longer active).
+        EnProceso = ofeIniciada
+        EnProduccion = ofeLanzada
+        SeriesAsignadas = ofeTerminada
     End Enum
 End Namespace
 Namespace Cyrinex.Expertis.Business.BusinessEnum
