@@ -263,9 +263,10 @@ Partial Public Class BdgCtrlOperacion
                 Dim intDecimalesSigDec As Integer = 2
 
                 Dim Filas As List(Of DataRow)
-                ' Deleted rows are excluded because reading their current values throws.
+                ' Deleted rows are excluded because reading their current values throws. Only the
+                ' materials of the line whose quantity changed follow it (the table holds every line's).
                 Filas = (From row As DataRow In dtt.AsEnumerable() _
-                        Where row.RowState <> DataRowState.Deleted).ToList()
+                        Where row.RowState <> DataRowState.Deleted AndAlso row(FieldIDLineaOperacionVino).Equals(Grid.GetValue(FieldIDLineaOperacionVino))).ToList()
 
                 For Each r As DataRow In Filas
                     ' Only lines flagged RecalcularMaterial follow the wine quantity. All
@@ -502,8 +503,9 @@ Partial Public Class BdgCtrlOperacion
                 If Not (dtt Is Nothing OrElse dtt.Rows.Count <= 0) Then
 
                     Dim Filas As List(Of DataRow)
+                    ' Only the centres of the line whose quantity changed (the table holds every line's).
                     Filas = (From row As DataRow In dtt.AsEnumerable() _
-                            Where row.RowState <> DataRowState.Deleted).ToList()
+                            Where row.RowState <> DataRowState.Deleted AndAlso row(FieldIDLineaOperacionVino).Equals(Grid.GetValue(FieldIDLineaOperacionVino))).ToList()
                     For Each r As DataRow In Filas
                         ' Only centre lines flagged PorCantidad follow the operation quantity.
                         ' They take the new quantity as is, not scaled, rounded to 2 decimals.

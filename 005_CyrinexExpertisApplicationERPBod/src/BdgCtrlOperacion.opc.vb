@@ -160,10 +160,11 @@ Partial Public Class BdgCtrlOperacion
         Me.EditingCellOperacionVino(sender, e)
     End Sub
 
-    ''' <summary>A charge line (global or of a wine) needs a date the operation's date allows.</summary>
+    ''' <summary>A charge line (global or of a wine) needs a date the operation's date allows; a sundry line also when changed.</summary>
     Protected Overridable Sub GridsImputaciones_AddingRecord(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles _
         GrdOperacionMaterial.AddingRecord, GrdOperacionCentro.AddingRecord, GrdOperacionMOD.AddingRecord, GrdOperacionVarios.AddingRecord, _
-        GrdOperacionVinoMaterial.AddingRecord, GrdOperacionVinoCentro.AddingRecord, GrdOperacionVinoMOD.AddingRecord, GrdOperacionVinoVarios.AddingRecord
+        GrdOperacionVinoMaterial.AddingRecord, GrdOperacionVinoCentro.AddingRecord, GrdOperacionVinoMOD.AddingRecord, GrdOperacionVinoVarios.AddingRecord, _
+        GrdOperacionVarios.UpdatingRecord
         e.Cancel = Me.CancelFechaOperacion(CType(sender, Grid))
     End Sub
 
