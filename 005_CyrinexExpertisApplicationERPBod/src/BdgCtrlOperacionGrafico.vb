@@ -13,6 +13,8 @@ Imports Cyrinex.Expertis.Engine.UI
 ''' </summary>
 Public Class BdgCtrlOperacionGrafico
     Inherits BdgCtrlOperacion
+    ' It reads and saves its operation itself, so a screen that holds it leaves its grids out of its data manager.
+    Implements Cyrinex.Expertis.Engine.UI.IOwnDataItems
 
     Private mDataManager As IDataManager
     Private WithEvents TsGrafico As System.Windows.Forms.ToolStrip

@@ -654,7 +654,7 @@ Partial Class BdgDiagramaDeposito
     Me.BdgCtrlOperacionGraficoPlan.AddAddOperacionVisible = True
     Me.BdgCtrlOperacionGraficoPlan.AllowDrop = True
     Me.BdgCtrlOperacionGraficoPlan.ChkMultipleVisible = True
-    Me.BdgCtrlOperacionGraficoPlan.ClaseOperacion = Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.PLANIFICADO
+    Me.BdgCtrlOperacionGraficoPlan.ClaseOperacion = Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Planificacion
     Me.BdgCtrlOperacionGraficoPlan.CurrentData = Nothing
     Me.BdgCtrlOperacionGraficoPlan.CurrentRow = Nothing
     Me.BdgCtrlOperacionGraficoPlan.Dock = System.Windows.Forms.DockStyle.Fill

@@ -86,8 +86,8 @@ Public Class BdgDiagramaDeposito
   Private Sub LoadDefaultValues()
     ' One table feeds all three vintage combos. DataSource is set before Value so the value can be
     ' found in the list.
-    Dim fwiDepData As DataTable = New BdgVendimia().Filter(Nothing, Nothing, Nothing)
-    Dim fwiDepValue As String = CStr(ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf BdgVendimia.UltimaVendimia, Nothing))
+    Dim fwiDepData As DataTable = New Business.Bodega.BdgVendimia().Filter()
+    Dim fwiDepValue As String = CStr(ExpertisApp.ExecuteTask(Of Object, Integer)(AddressOf Business.Bodega.BdgVendimia.UltimaVendimia, Nothing))
       Me.fwiVendimia.DataSource = fwiDepData
       Me.fwiVendimiaDeposito.DataSource = fwiDepData
       ' Setting each Value raises its ValueChanged handler, which reloads the matching
@@ -129,7 +129,7 @@ Public Class BdgDiagramaDeposito
     mDepositos.EntityName = GetType(BdgDiagramaDeposito).Name
     mDepositos.Name = mDepositos.EntityName()
     mDepositos.ViewName = "frmBdgDiagramaDeposito"
-    mDepositos.RelationMode = RelationMode.FirstLevel
+    mDepositos.RelationMode = RelationMode.ChildMode
     mDepositos.PrimaryDataFields = New String() {"IDDiagrama"}
     mDepositos.SecondaryDataFields = mDepositos.PrimaryDataFields
     Me.AddDataItem(mDepositos)
@@ -138,7 +138,7 @@ Public Class BdgDiagramaDeposito
     mVinos.EntityName = GetType(BdgDepositoVino).Name
     mVinos.Name = mVinos.EntityName()
     mVinos.ViewName = "frmBdgDiagramaDepositoVino"
-    mVinos.RelationMode = RelationMode.FirstLevel
+    mVinos.RelationMode = RelationMode.ChildMode
     mVinos.PrimaryDataFields = New String() {"IDDiagrama"}
     mVinos.SecondaryDataFields = mVinos.PrimaryDataFields
     Me.AddDataItem(mVinos)
@@ -234,7 +234,7 @@ Public Class BdgDiagramaDeposito
         Dim iDragDrop = New DataOrigenDragDrop
         ' The full namespace path picks the namespace-level enum, not the private nested
         ' OrigenDragDrop of the same name declared in this class.
-        iDragDrop.Origen = Cyrinex.Expertis.Application.ERP.Bodega.OrigenDragDrop.EntradaDepositoPendiente
+        iDragDrop.Origen = Cyrinex.Lornezo.Application.ERP.Bodega.OrigenDragDrop.EntradaDepositoPendiente
         iDragDrop.ID = CStr(Me.grdVendimiaDepositos.GetValue("IDEntrada"))
 
         'Buscamos la entrada seleccionada
@@ -491,7 +491,7 @@ Public Class BdgDiagramaDeposito
   Private Sub PaintPanel_GoToRecord(ByVal ClaseOperacion As Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion, ByVal NOperacion As String) Handles PaintPanel.GoToRecord
     If Not Me.DesignMode Then
       Select Case ClaseOperacion
-        Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.PLANIFICADO
+        Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Planificacion
           Me.BdgCtrlOperacionGraficoPlan.GoToRecord(NOperacion)
           Me.PaintPanel_SeleccionarPanelInfoExtra("Configurador de Operaciones Planificadas", True)
         Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.REAL
@@ -505,7 +505,7 @@ Public Class BdgDiagramaDeposito
   Private Sub PaintPanel_ProponerNuevaOperacion(ByVal ClaseOperacion As Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion, ByVal lstPropuesta As Cyrinex.Expertis.Business.Bodega.DataPrcPropuestaOperacionResult) Handles PaintPanel.ProponerNuevaOperacion
     If Not Me.DesignMode Then
       Select Case ClaseOperacion
-        Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.PLANIFICADO
+        Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Planificacion
           Me.BdgCtrlOperacionGraficoPlan.GetDatosPropuestaOperacion(lstPropuesta)
           Me.PaintPanel_SeleccionarPanelInfoExtra("Configurador de Operaciones Planificadas", True)
         Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.REAL
@@ -518,7 +518,7 @@ Public Class BdgDiagramaDeposito
 
   Private Sub PaintPanel_SetDatosOperacion(ByVal ClaseOperacion As Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion, ByVal IDTipoOperacion As String, ByVal FechaOperacion As Date, ByVal CrearNuevaOperacion As Boolean) Handles PaintPanel.SetDatosOperacion
     Select Case ClaseOperacion
-      Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.PLANIFICADO
+      Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Planificacion
         ' The multiple checkbox is hidden once an operation is set from the diagram, and nothing
         ' in this file shows it again.
         Me.BdgCtrlOperacionGraficoPlan.ChkMultipleVisible = False
@@ -531,7 +531,7 @@ Public Class BdgDiagramaDeposito
   Private Sub PaintPanel_GetDatosOperacion(ByVal ClaseOperacion As Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion) Handles PaintPanel.GetDatosOperacion
     'Laamamos al vínculo entre el botón de la barra y el control al menos una vez
     Select Case ClaseOperacion
-      Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.PLANIFICADO
+      Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Planificacion
         Me.PaintPanel.SettingVinculoControlOperaciones(Me.BdgCtrlOperacionGraficoPlan.IDTipoOperacion, Me.BdgCtrlOperacionGraficoPlan.FechaOperacion, _
           Me.BdgCtrlOperacionGraficoPlan.GridOrigen, Me.BdgCtrlOperacionGraficoPlan.GridDestino)
       Case Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.REAL

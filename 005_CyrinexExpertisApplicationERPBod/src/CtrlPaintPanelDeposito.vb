@@ -460,17 +460,17 @@ Partial Public Class CtrlPaintPanelDeposito
     End Sub
 
     Protected Overridable Sub AsignarEntradaDeposito(ByVal strIDEntrada As String, ByVal strIDDepositoDestino As String)
-        Dim stParams As New BdgDiagramaDeposito.stAsignarEntradaADeposito
+        Dim stParams As New Business.Bodega.BdgDiagramaDeposito.stAsignarEntradaADeposito
         With stParams
             .IDDeposito = strIDDepositoDestino
             .IDEntrada = strIDEntrada
         End With
 
         'Realizar la llamada al metodo del negocio que hace el proceso de asignación
-        Dim ResprcAsignar As BdgDiagramaDeposito.stAsignarEntradaADepositoResult = _
-                            ExpertisApp.ExecuteTask(Of BdgDiagramaDeposito.stAsignarEntradaADeposito, BdgDiagramaDeposito.stAsignarEntradaADepositoResult) _
-                                           (New Task(Of BdgDiagramaDeposito.stAsignarEntradaADeposito, BdgDiagramaDeposito.stAsignarEntradaADepositoResult) _
-                                                         (AddressOf BdgDiagramaDeposito.AsignarEntradaADeposito), stParams)
+        Dim ResprcAsignar As Business.Bodega.BdgDiagramaDeposito.stAsignarEntradaADepositoResult = _
+                            ExpertisApp.ExecuteTask(Of Business.Bodega.BdgDiagramaDeposito.stAsignarEntradaADeposito, Business.Bodega.BdgDiagramaDeposito.stAsignarEntradaADepositoResult) _
+                                           (New Task(Of Business.Bodega.BdgDiagramaDeposito.stAsignarEntradaADeposito, Business.Bodega.BdgDiagramaDeposito.stAsignarEntradaADepositoResult) _
+                                                         (AddressOf Business.Bodega.BdgDiagramaDeposito.AsignarEntradaADeposito), stParams)
 
         'Mostrar al usuario el resultado del proceso
         If ResprcAsignar.Realizado Then

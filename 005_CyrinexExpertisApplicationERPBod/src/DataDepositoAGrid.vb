@@ -75,8 +75,8 @@ Module EnviarDeposito_GraficoAGrid
 
         ' Origen writes to the source grid, and every other Tipo writes to the destination grid.
         Dim oGridDestino As Grid = IIf(data.Tipo = enumTipoEnvio.Origen, data.GridOrigenOp, data.GridDestinoOp)
-        ' Nothing is inserted into a grid that allows new rows itself.
-        If CType(oGridDestino, GridBase).AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True Then
+        ' Nothing is inserted into a grid that takes no new rows (a locked operation's, EnableGrid).
+        If CType(oGridDestino, GridBase).AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False Then
         Else
             ' An unbound grid is bound to an empty result of the view for Tipo and ClaseOperacion,
             ' so its columns exist before values are set.

@@ -1,8 +1,15 @@
 ''' <summary>
-''' The deposit diagram's work on the business (005 BdgDiagramaDeposito, CtrlPaintPanelDeposito): a
-''' grape intake still to put in a deposit, dropped on one, goes into it.
+''' The deposits on a diagram (tbBdgDiagramaDeposito: IDDiagrama, IDDeposito, the place X, Y, Ancho, Alto on
+''' the drawing and whether it is locked there, Bloqueado), which 005's BdgDiagramaDeposito saves, and the
+''' diagram's work on the business (005 BdgDiagramaDeposito, CtrlPaintPanelDeposito): a grape intake still
+''' to put in a deposit, dropped on one, goes into it.
 ''' </summary>
 Public Class BdgDiagramaDeposito
+    Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
+    Private Const cnEntidad As String = "tbBdgDiagramaDeposito"
+    Public Sub New()
+        MyBase.New(cnEntidad)
+    End Sub
 
     ''' <summary>The intake and the deposit it goes into.</summary>
     <Serializable()> Public Class stAsignarEntradaADeposito

@@ -1401,7 +1401,8 @@ Public Class FormBase
                 RegisterChangeSender(CType(ctl, IChangeSender))
             End If
 
-            If ctl.Controls.Count > 0 Then
+            ' The items inside a control that keeps its own data (IOwnDataItems) are its own, not the form's.
+            If ctl.Controls.Count > 0 AndAlso Not TypeOf ctl Is IOwnDataItems Then
                 BuildCollections(ctl.Controls)
             End If
         Next

@@ -1,0 +1,78 @@
+' 005 Bodega: the deposits' diagram (Bodega > Depósitos > BDGDIAGRAMA). The diagram 99001 (99_005_BodegaTanquesDiagrama)
+' holds the tanks D099A, D099B, D099C (the wine T99C) and D099K; the intake E-9902 (300 kg) is still to go into a deposit.
+Partial Public Class BodegaMaestrosTests
+
+    Private Shared Function Diagrama099() As SimpleMnto
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDIAGRAMA"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {99001}))
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>The diagram draws its four tanks; a tank moved on the drawing keeps its place, saved through BdgDiagramaDeposito.</summary>
+    <Test()> Public Sub DiagramaDibujaSusDepositosYGuardaSuSitio()
+        Dim bo As New BdgDiagramaDeposito
+        Dim form As SimpleMnto = Diagrama099()
+        Try
+            Assert.AreEqual("Diagrama 099", CStr(form.CurrentRow("DescDiagrama")))
+            Dim panel As ScrollableControl = Pantallas.Control(Of ScrollableControl)(form, "PaintPanel")
+            CollectionAssert.AreEquivalent(New String() {"D099A", "D099B", "D099C", "D099K"}, panel.Controls.Cast(Of Control)().Where(Function(c) c.Name.StartsWith("D099")).Select(Function(c) c.Name).ToArray())
+            panel.Controls("D099B").Left = 200 + panel.AutoScrollPosition.X
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual(200, CInt(bo.SelOnPrimaryKey(99001, "D099B").Rows(0)("X")))
+        Finally
+            Pantallas.Cerrar()
+            Dim dt As DataTable = bo.SelOnPrimaryKey(99001, "D099B")
+            dt.Rows(0)("X") = 80
+            bo.Update(dt)
+        End Try
+    End Sub
+
+    ''' <summary>A tank sent to a planned operation's origin goes to the planned operations' control, not the real one.</summary>
+    <Test()> Public Sub DiagramaEnviaAlControlDeOperacionesPlanificadas()
+        Dim form As SimpleMnto = Diagrama099()
+        Try
+            Dim panel As Cyrinex.Expertis.Application.ERP.Bodega.CtrlPaintPanelDeposito = Pantallas.Campo(Of Cyrinex.Expertis.Application.ERP.Bodega.CtrlPaintPanelDeposito)(form, "PaintPanel")
+            Dim plan As Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacionGrafico = Pantallas.Campo(Of Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacionGrafico)(form, "BdgCtrlOperacionGraficoPlan")
+            Dim real As Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacionGrafico = Pantallas.Campo(Of Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacionGrafico)(form, "BdgCtrlOperacionGraficoReal")
+            panel.IDTipoOperacion = "B099TRA"
+            Pantallas.SinMensajes(Sub() panel.AccionEnviar(Cyrinex.Expertis.Business.BusinessEnum.BdgClaseOperacion.Planificacion, Cyrinex.Lornezo.Application.ERP.Bodega.enumTipoEnvio.Origen, "D099C"))
+            CollectionAssert.AreEqual(New String() {"D099C"}, Pantallas.Columna(plan.GridOrigen, "IDDeposito"))
+            Assert.AreEqual("B099TRA", CStr(plan.CurrentRow("IDTipoOperacion")))
+            Assert.IsNull(real.CurrentRow)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>A pending intake dropped on a tank goes into it (064 BdgDiagramaDeposito.AsignarEntradaADeposito), once asked.</summary>
+    <Test()> Public Sub DiagramaLlevaLaEntradaSoltadaAlDeposito()
+        Dim form As SimpleMnto = Diagrama099()
+        Try
+            Dim panel As Cyrinex.Expertis.Application.ERP.Bodega.CtrlPaintPanelDeposito = Pantallas.Campo(Of Cyrinex.Expertis.Application.ERP.Bodega.CtrlPaintPanelDeposito)(form, "PaintPanel")
+            ' The vintage of the intakes' panel, whose pending intakes the drop reloads.
+            Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "fwiVendimiaDeposito").Value = 2025)
+            Dim entrada As New Cyrinex.Expertis.Application.ERP.Bodega.DataOrigenDragDrop
+            entrada.Origen = Cyrinex.Lornezo.Application.ERP.Bodega.OrigenDragDrop.EntradaDepositoPendiente
+            entrada.ID = "990994"
+            entrada.NOrigen = "E-9902"
+            entrada.EjecutarProceso = True
+            Dim soltar As Reflection.MethodInfo = panel.GetType().GetMethod("CtrlDeposito_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim args As New DragEventArgs(New DataObject(entrada), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move)
+            Dim textos As List(Of String) = Pantallas.Responder(Sub()
+                                                                      Try
+                                                                          soltar.Invoke(panel, New Object() {panel.Controls("D099K"), args})
+                                                                      Catch ex As Reflection.TargetInvocationException
+                                                                          Assert.Fail(ex.InnerException.ToString())
+                                                                      End Try
+                                                                  End Sub, DialogResult.Yes)
+            CollectionAssert.AreEqual(New String() {"¿Desea llevar la entrada 'E-9902' al depósito 'D099K'?", "Proceso finalizado correctamente."}, textos)
+            Dim lineas As DataTable = New BdgEntradaDeposito().Filter(New NumberFilterItem("IDEntrada", FilterOperator.Equal, 990994))
+            Assert.AreEqual("D099K", CStr(lineas.Rows(0)("IDDeposito")))
+            Assert.AreEqual(300, CDbl(lineas.Rows(0)("Cantidad")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
+End Class
