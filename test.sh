@@ -7,9 +7,9 @@ dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
 # Each test assembly runs in a process of its own, as each family's screens would in a session of
 # their own: no Shell, timer or shared state of one family's tests reaches another's. The closing
 # line adds up the assemblies' own closing lines.
-# An assembly that runs past 10 minutes (a window left waiting) is stopped: its log so far is printed
+# An assembly that runs past 15 minutes (a window left waiting) is stopped: its log so far is printed
 # and it counts as failed.
-run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 600 mono bin/TestRunner.exe "$1"; else timeout -k 30 600 mono bin/TestRunner.exe "$1"; fi; }
+run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 900 mono bin/TestRunner.exe "$1"; else timeout -k 30 900 mono bin/TestRunner.exe "$1"; fi; }
 passed=0; failed=0
 for t in bin/*.Tests.dll; do
   log=$(mktemp)

@@ -50,8 +50,8 @@ Partial Public Class BodegaMaestrosTests
         Dim form As SimpleMnto = Diagrama099()
         Try
             Dim panel As Cyrinex.Expertis.Application.ERP.Bodega.CtrlPaintPanelDeposito = Pantallas.Campo(Of Cyrinex.Expertis.Application.ERP.Bodega.CtrlPaintPanelDeposito)(form, "PaintPanel")
-            ' The vintage of the intakes' panel, whose pending intakes the drop reloads.
-            Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "fwiVendimiaDeposito").Value = 2025)
+            ' The intakes' panel keeps the latest vintage it was given on load; the drop reloads its pending intakes.
+            Assert.AreEqual(2025, CInt(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "fwiVendimiaDeposito").Value))
             Dim entrada As New Cyrinex.Expertis.Application.ERP.Bodega.DataOrigenDragDrop
             entrada.Origen = Cyrinex.Lornezo.Application.ERP.Bodega.OrigenDragDrop.EntradaDepositoPendiente
             entrada.ID = "990994"

@@ -268,6 +268,8 @@ namespace Janus.Windows.GridEX.EditControls
         public int TextLength { get { return cb.Text.Length; } }
 
         bool binding;
+        // The Janus combo keeps its value while its list is sorted; the inner combo would follow the list's position.
+        IBindingList boundList;
         void Bind()
         {
             object v = Value;
@@ -277,6 +279,9 @@ namespace Janus.Windows.GridEX.EditControls
             binding = true;
             try
             {
+                if (boundList != null) { boundList.ListChanged -= BoundListResetting; boundList.ListChanged -= BoundListReset; }
+                boundList = list as IBindingList;
+                if (boundList != null) boundList.ListChanged += BoundListResetting;
                 cb.DataSource = null;
                 if (list == null) return;
                 if (!string.IsNullOrEmpty(displayMember)) cb.DisplayMember = displayMember;
@@ -285,6 +290,7 @@ namespace Janus.Windows.GridEX.EditControls
                 cb.DataSource = list;
                 if (!string.IsNullOrEmpty(displayMember)) cb.DisplayMember = displayMember;
                 if (!string.IsNullOrEmpty(valueMember)) cb.ValueMember = valueMember;
+                if (boundList != null) boundList.ListChanged += BoundListReset;
                 cb.SelectedIndex = -1;
                 binding = false;
                 if (v != null && !(v is DBNull)) Value = v;
@@ -292,6 +298,16 @@ namespace Janus.Windows.GridEX.EditControls
             catch (ArgumentException) { }
             finally { binding = false; }
             CheckValueChanged();
+        }
+
+        // Heard before and after the inner combo takes a reset of its list: what it selects meanwhile is no change.
+        bool resetting;
+        void BoundListResetting(object sender, ListChangedEventArgs e) { if (e.ListChangedType == ListChangedType.Reset && !binding) resetting = true; }
+        void BoundListReset(object sender, ListChangedEventArgs e)
+        {
+            if (!resetting) return;
+            resetting = false;
+            if (!(lastValue == null || lastValue is DBNull)) Value = lastValue; else CheckValueChanged();
         }
 
         // A value set on a combo with no data source that its list doesn't hold is kept as it was set (as the
@@ -363,7 +379,7 @@ namespace Janus.Windows.GridEX.EditControls
         protected virtual void OnDropDownHide(DropDownHideEventArgs e) { DropDownHide?.Invoke(this, e); }
         void CheckValueChanged()
         {
-            if (binding) return;
+            if (binding || resetting) return;
             object v = Value;
             // Nothing and DBNull are both "no value": going from one to the other is no change.
             bool empty = v == null || v is DBNull, wasEmpty = lastValue == null || lastValue is DBNull;
