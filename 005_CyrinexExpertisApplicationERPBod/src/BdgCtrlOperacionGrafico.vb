@@ -93,7 +93,7 @@ Public Class BdgCtrlOperacionGrafico
         If CrearNuevaOperacion OrElse Me.CurrentRow Is Nothing Then
             Me.SettingEntidades()
             Dim data As DataPrcPropuestaOperacionResult = Me.LeerOperacion(New NoRowsFilterItem)
-            data.OperacionCabecera = BusinessHelper.CreateBusinessObject(Me.Entidad(0)).AddNewForm()
+            data.OperacionCabecera = BusinessHelper.CreateBusinessObject(Me.EntityName).AddNewForm()
             data.OperacionCabecera.Rows(0)("IDTipoOperacion") = IDTipoOperacion
             data.OperacionCabecera.Rows(0)("Fecha") = FechaOperacion
             ' A new plan starts planned, the state the planned operations' query lists.
@@ -127,7 +127,7 @@ Public Class BdgCtrlOperacionGrafico
         If Me.CurrentRow Is Nothing Then Exit Sub
         Me.BindingContext(Me.CurrentData).EndCurrentEdit()
         Dim ud As New UpdateData
-        ud.EntityName = Me.Entidad(0)
+        ud.EntityName = Me.EntityName
         ud.Data = Me.CurrentData
         ud.CreateTransaction = True
         Dim grids() As Grid = Me.GridsLineas()
@@ -159,14 +159,14 @@ Public Class BdgCtrlOperacionGrafico
                            GrdOperacionVinoMaterial, GrdOperacionVinoMOD, GrdOperacionVinoCentro, GrdOperacionVinoVarios}
     End Function
 
-    ''' <summary>The entity of each slot of GridsLineas, by the control's class (planned or real).</summary>
+    ''' <summary>The entity of each line slot of GridsLineas, by the control's class (planned or real); the header's is EntityName.</summary>
     Private Function Entidad(ByVal i As Integer) As String
         If Me.ClaseOperacion = BdgClaseOperacion.Plan Then
-            Return New String() {OPERACION_PREVISTA.Operacion, OPERACION_PREVISTA.OperacionVino, OPERACION_PREVISTA.OperacionVino, _
+            Return New String() {Nothing, OPERACION_PREVISTA.OperacionVino, OPERACION_PREVISTA.OperacionVino, _
                 OPERACION_PREVISTA.OperacionMaterial, OPERACION_PREVISTA.OperacionMOD, OPERACION_PREVISTA.OperacionCentro, OPERACION_PREVISTA.OperacionVarios, _
                 OPERACION_PREVISTA.OperacionVinoMaterial, OPERACION_PREVISTA.OperacionVinoMOD, OPERACION_PREVISTA.OperacionVinoCentro, OPERACION_PREVISTA.OperacionVinoVarios}(i)
         End If
-        Return New String() {OPERACION_REAL.Operacion, OPERACION_REAL.OperacionVino, OPERACION_REAL.OperacionVino, _
+        Return New String() {Nothing, OPERACION_REAL.OperacionVino, OPERACION_REAL.OperacionVino, _
             OPERACION_REAL.OperacionMaterial, OPERACION_REAL.OperacionMOD, OPERACION_REAL.OperacionCentro, OPERACION_REAL.OperacionVarios, _
             OPERACION_REAL.OperacionVinoMaterial, OPERACION_REAL.OperacionVinoMOD, OPERACION_REAL.OperacionVinoCentro, OPERACION_REAL.OperacionVinoVarios}(i)
     End Function
@@ -187,7 +187,7 @@ Public Class BdgCtrlOperacionGrafico
     Private Function LeerOperacion(ByVal f As IFilter) As DataPrcPropuestaOperacionResult
         Dim de As New DataEngine
         Dim data As New DataPrcPropuestaOperacionResult
-        data.OperacionCabecera = BusinessHelper.CreateBusinessObject(Me.Entidad(0)).Filter(f)
+        data.OperacionCabecera = BusinessHelper.CreateBusinessObject(Me.EntityName).Filter(f)
         data.OperacionVinoOrigen = de.Filter(Vista(1), f)
         data.OperacionVinoDestino = de.Filter(Vista(2), f)
         data.OperacionMaterial = de.Filter(Vista(3), f)
