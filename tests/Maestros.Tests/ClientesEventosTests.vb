@@ -3,6 +3,7 @@
 ' quantity scale, an observation, holidays), C016BLQ (blocked) and 16001 (numbered by figures);
 ' the jobs its events carry: the accounts made from the customer's code and their descriptions, the
 ' towns' search, the block and group options, and the articles' scales with their editable cells.
+' The client types' screen (MntoTiposCliente, MTIPOCLIENTE) with the reasons of no insurance its grid offers.
 <TestFixture()> Public Class ClientesEventosTests
 
     <OneTimeSetUp()> Public Sub AbrirSesion()
@@ -227,6 +228,29 @@
             Global.Expertis.ScreenSupport.Pantallas.Cerrar()
             Dim dt As DataTable = o.Filter(New StringFilterItem("Observacion", "Llamar antes de servir."))
             If dt.Rows.Count > 0 Then o.Delete(dt)
+        End Try
+    End Sub
+
+    ' The client types' screen (MTIPOCLIENTE) offers the reasons of no insurance in its grid's
+    ' drop-down and saves a new type with the one chosen.
+    <Test()> Public Sub MntoTiposClienteGuardaElMotivoNoAsegurado()
+        Dim form As GridMnto = DirectCast(Global.Expertis.ScreenSupport.Pantallas.Abrir("MTIPOCLIENTE"), GridMnto)
+        Dim tc As New TipoCliente
+        Try
+            Dim motivos As DataTable = DirectCast(form.Grid.RootTable.Columns("IDMotivoNoAsegurado").DropDown.DataSource, DataTable)
+            CollectionAssert.Contains((From r As DataRow In motivos.Rows Select CStr(r("IDMotivo"))).ToList(), "DENEG")
+            Dim data As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Dim row As DataRow = data.NewRow()
+            row("IDTipoCliente") = "T016"
+            row("DescTipoCliente") = "Prueba"
+            row("IDMotivoNoAsegurado") = "DENEG"
+            data.Rows.Add(row)
+            form.UpdateData()
+            Assert.AreEqual("DENEG", tc.SelOnPrimaryKey("T016").Rows(0)("IDMotivoNoAsegurado"))
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Dim dt As DataTable = tc.SelOnPrimaryKey("T016")
+            If dt.Rows.Count > 0 Then tc.Delete(dt)
         End Try
     End Sub
 
