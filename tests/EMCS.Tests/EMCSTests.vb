@@ -124,6 +124,40 @@ Imports Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra
         Assert.AreEqual(0, Controles(id).Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' A DAA with its ARC: its change of destination, internal (IE113) and intra-community (IE813),
+    ''' takes the DAA's consignee as the new one, and its losses and excesses (IE871) the lines that
+    ''' have them, with their analysis.
+    ''' </summary>
+    <Test()> Public Sub ElCambioDeDestinoYLasPerdidasSePreparanConLosDatosDelDAA()
+        Dim id As Guid = NuevoDAA("DAA071-T6")
+        Dim cab As New BdgDAACabecera
+        Dim dt As DataTable = cab.SelOnPrimaryKey(id)
+        dt.Rows(0)("AadReferenceCode") = "26ES00000000000000071"
+        dt.Rows(0)("ArcSecuencia") = 1
+        dt.Rows(0)("RegimenFiscal") = "1"
+        dt.Rows(0)("TipoDestinoInterno") = "1"
+        dt.Rows(0)("NumeroSecuenciaPerExc") = "1"
+        dt.Rows(0)("FechaAnalisisPerExc") = Today
+        cab.Update(dt)
+        Dim lin As New BdgDAALinea
+        Dim lineas As DataTable = lin.Filter(New FilterItem("IDDaa", id))
+        lineas.Rows(0)("TienePerdidasExcesos") = True
+        lineas.Rows(0)("DescAnalisisPerExc") = "Merma en el transporte"
+        lineas.Rows(0)("QExcesoFalta") = 740
+        lin.Update(lineas)
+
+        Dim ie113 As Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.IE113Tipo = ExpertisApp.ExecuteTask(Of Guid, Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.IE113Tipo)(AddressOf EMCSIE113VX_DAA_CambioDest_Inter.PrepararMensajeCambioDestinoDAAInterno, id)
+        Assert.AreEqual("Caves de Bordeaux", ie113.Cuerpo.CambioDeDestinatario.NuevoDestinatario.DestinatarioNombre)
+        Assert.AreEqual("26ES00000000000000071", ie113.Cuerpo.CambioDeDestinatario.Documento.Arc)
+        Dim ie813 As Cyrinex.Expertis.Business.EMCS.IE813_DAA_CambioDest_Intra.CD813AType = ExpertisApp.ExecuteTask(Of Guid, Cyrinex.Expertis.Business.EMCS.IE813_DAA_CambioDest_Intra.CD813AType)(AddressOf EMCSIE813VX_CambioDest_Intra.PrepararMensajeEnvioCambioDestinoDAAIntracomunitario, id)
+        Assert.AreEqual("Caves de Bordeaux", ie813.Body.ChangeOfDestination.ChangedDestination.NewConsigneeTrader.TraderName)
+        Dim ie871 As Cyrinex.Expertis.Business.EMCS.IE871_PE_Intra.IE871Type = ExpertisApp.ExecuteTask(Of Guid, Cyrinex.Expertis.Business.EMCS.IE871_PE_Intra.IE871Type)(AddressOf EMCSIE871VX_PE_DAA_Intra.PrepararMensajePerdidasExcesosDAAIntracomunitario, id)
+        Dim analisis = ie871.Body.ExplanationOnReasonForShortage.BodyAnalysis.Single()
+        Assert.AreEqual("Merma en el transporte", analisis.Explanation.Value)
+        Assert.AreEqual(740D, CDec(analisis.ActualQuantity))
+    End Sub
+
     <Test()> Public Sub LosFicherosSeNombranPorSuTipoYElNumeroDelDAA()
         Dim datos As New EMCSGeneral.DataGetNombreFichero(enumEMCSGrabarAduanetTipoFichero.CancelDAAIntra, False, "", "20261201120000000")
         datos.NDAA = "D1"
