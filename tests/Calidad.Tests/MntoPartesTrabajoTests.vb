@@ -44,4 +44,15 @@ Partial Public Class MntoMaestroTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The route's work report (MNTOPATRAB "Generar Parte de Trabajo de una Ruta") offers the hour
+    ''' types of the operator's category with their description and the rate it takes (PrecioHoraA).
+    ''' </summary>
+    <Test()> Public Sub ElParteDeUnaRutaOfreceLasHorasDeLaCategoriaConSuPrecio()
+        Dim horas As DataTable = New DataEngine().Filter("advHoraCategoria", New StringFilterItem("IDCategoria", "OF1"))
+        Assert.AreEqual(2, horas.Rows.Count)
+        Assert.AreEqual(25.0, CDbl(horas.Select("IDHora = 'N'")(0)("PrecioHoraA")))
+        Assert.AreEqual("Extra", horas.Select("IDHora = 'E'")(0)("DescHora"))
+    End Sub
+
 End Class
