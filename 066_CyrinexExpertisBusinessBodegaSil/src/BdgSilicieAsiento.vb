@@ -76,6 +76,7 @@ Public Class BdgSilicieAsiento
         Dim dtCarga As DataTable = New BdgSilicieHistoricoCarga().AddNewForm()
         Dim drCarga As DataRow = dtCarga.Rows(0)
         drCarga("IDModelo") = data.IDModelo
+        drCarga("IDCAE") = data.SYNOLOR
         drCarga("FechaDesde") = data.FechaDesde
         drCarga("FechaHasta") = data.FechaHasta
         drCarga("Apertura") = data.Apertura

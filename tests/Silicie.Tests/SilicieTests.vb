@@ -215,6 +215,13 @@
         Assert.AreEqual(300, CDbl(cargados.Rows(1)("Cantidad")))
         Assert.AreEqual(CInt(cargados.Rows(0)("NumRefInterno")) + 1, CInt(cargados.Rows(1)("NumRefInterno")))
 
+        ' Each load is kept in the history of its establishment (the entries screen's "Histórico de
+        ' Carga de Asientos" lists the loads by the establishment's IDCAE).
+        Dim historico As New Filter
+        historico.Add(New StringFilterItem("IDCAE", Synolor))
+        historico.Add(New DateFilterItem("FechaHasta", FilterOperator.Equal, #5/31/2026#))
+        Assert.That(New DataEngine().Filter("tbBdgSilicieHistoricoCarga", historico).Rows.Count, [Is].GreaterThanOrEqualTo(2))
+
         Dim fa As New Filter
         fa.Add(New StringFilterItem("SYNOLOREs", Synolor))
         fa.Add(New BooleanFilterItem("Apertura", True))
