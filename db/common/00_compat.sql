@@ -113,3 +113,15 @@ CREATE OR REPLACE FUNCTION standin.datepart(text, timestamp) RETURNS integer
     SELECT CASE standin.datepart_unit($1)
         WHEN 'dow' THEN extract(dow FROM $2)::integer + 1
         ELSE date_part(standin.datepart_unit($1), $2)::integer END $$;
+
+-- '' compared with a column (the stand-in writes col = '' as col = standin.empty_as(col)): SQL Server
+-- converts the empty string to the column's type, an int or float taking it as 0.
+CREATE OR REPLACE FUNCTION standin.empty_as(anyelement) RETURNS anyelement
+    LANGUAGE plpgsql IMMUTABLE AS $$
+BEGIN
+    IF pg_typeof($1) IN ('smallint'::regtype, 'integer'::regtype, 'bigint'::regtype, 'real'::regtype, 'double precision'::regtype) THEN
+        RETURN 0;
+    END IF;
+    RETURN '';
+END
+$$;

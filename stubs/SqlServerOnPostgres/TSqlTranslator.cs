@@ -210,6 +210,7 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
             tokens = RewriteOrderBy(tokens);
             tokens = RewriteExec(tokens);
             tokens = RewriteDelete(tokens);
+            tokens = RewriteEmptyStrings(tokens);
             return Join(tokens);
         }
 
@@ -700,6 +701,26 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
                 if (next < 0 || tokens[next].IsWord("from")) continue;
                 if (tokens[next].Kind != TokenKind.Word && tokens[next].Kind != TokenKind.Quoted && tokens[next].Kind != TokenKind.Bracketed) continue;
                 tokens.Insert(next, new Token(TokenKind.Word, "FROM "));
+            }
+            return tokens;
+        }
+
+        /// <summary>
+        /// A column compared with '' (col = '', col &lt;&gt; N'', ...) -> col = standin.empty_as(col):
+        /// SQL Server converts the empty string to the column's type, an int or float column taking
+        /// it as 0, where PostgreSQL refuses '' as a number.
+        /// </summary>
+        private static List<Token> RewriteEmptyStrings(List<Token> tokens)
+        {
+            for (int i = 0; i < tokens.Count; i++)
+            {
+                if (tokens[i].Kind != TokenKind.String || tokens[i].Text != "''") continue;
+                int op = PreviousSignificant(tokens, i);
+                if (op < 0 || tokens[op].Kind != TokenKind.Symbol || Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=" }, tokens[op].Text) < 0) continue;
+                int start = PreviousSignificant(tokens, op);
+                if (start < 0 || (tokens[start].Kind != TokenKind.Word && tokens[start].Kind != TokenKind.Quoted) || tokens[start].IsWord("end") || tokens[start].IsWord("null")) continue;
+                while (start >= 2 && tokens[start - 1].IsSymbol(".") && (tokens[start - 2].Kind == TokenKind.Word || tokens[start - 2].Kind == TokenKind.Quoted)) start -= 2;
+                tokens[i] = new Token(TokenKind.Word, "standin.empty_as(" + Join(tokens.GetRange(start, PreviousSignificant(tokens, op) - start + 1)) + ")");
             }
             return tokens;
         }

@@ -90,6 +90,16 @@ namespace Data.Tests
             CollectionAssert.DoesNotContain(found, filled);
         }
     
+        // A filter of '' on an int column (MNTOFINCA "Abrir Obra" on a vineyard with no project): SQL
+        // Server takes the empty string as 0 in the column's type; on a text column it stays ''.
+        [Test]
+        public void AnEmptyStringComparedWithAnIntColumnIsTakenAsZero()
+        {
+            DataTable read = new DataEngine().Filter("tbMaestroTipoMovimiento", new StringFilterItem("IDTipoMovimiento", ""));
+            CollectionAssert.AreEqual(new[] { "INV" }, read.Rows.Cast<DataRow>().Select(r => (string)r["CodTipoMovimiento"]).ToArray());
+            Assert.AreEqual(0, new DataEngine().Filter("tbMaestroTipoMovimiento", new StringFilterItem("CodTipoMovimiento", "")).Rows.Count);
+        }
+
         // Two users read the same row; the second save finds it changed by the first and is refused.
         [Test]
         public void ASaveOverARowChangedSinceItWasReadIsRefused()
