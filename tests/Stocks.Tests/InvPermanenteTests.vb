@@ -162,14 +162,16 @@
     ''' <summary>
     ''' What the posting of stock movements (CICONTAMOVTOS "Contabilizar Movimientos") and of work in
     ''' progress (CICONTAOFCONTROL "Contabilizar") reads: the positive adjustment of 5 at 20 as an
-    ''' adjustment (class 0) of 100 with the running stock 4 after it; the order's operation with its 6
-    ''' good units still to post.
+    ''' adjustment (class 0) of 100 with the running stock 4 after it, a purchase receipt's as an input;
+    ''' the order's operation with its 6 good units still to post.
     ''' </summary>
     <Test()> Public Sub LaContabilizacionLeeElMovimientoYLaOperacionPendientes()
         Dim mov As DataRow = New DataEngine().Filter("vNegEnlaceContableMovimientos", New NumberFilterItem("IDLineaMovimiento", 390031)).Rows(0)
         Assert.AreEqual(0, CInt(mov("ClaseMovimiento")))
         Assert.AreEqual(100.0, CDbl(mov("ImporteA")))
         Assert.AreEqual(4.0, CDbl(mov("Acumulado")))
+        Dim entrada As DataTable = New DataEngine().Filter("vNegEnlaceContableMovimientos", New NumberFilterItem("IDTipoMovimiento", 1))
+        Assert.AreEqual(2, CInt(entrada.Rows(0)("ClaseMovimiento")))
         Dim operacion As DataRow = New DataEngine().Filter("vNegEnlaceContableOFControl", New NumberFilterItem("IDOrdenRuta", 390051)).Rows(0)
         Assert.AreEqual("OF039-1", operacion("NOrden"))
         Assert.AreEqual(6.0, CDbl(operacion("QContabilizarNIIF")))
