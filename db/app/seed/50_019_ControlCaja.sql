@@ -30,9 +30,9 @@ INSERT INTO tbsolicitudtransferenciacabecera (idsolicitud, nsolicitud, fechasoli
 VALUES (190201, 'ST019-1', CURRENT_DATE, 'TPV086', 'TPV086', 'V001ALM', 'V002ALM', 'VEN086');
 INSERT INTO tbsolicitudtransferencialinea (idsolicitudlinea, idsolicitud, idarticulo, cantidadsolicitada)
 VALUES (190202, 190201, 'CAJ019-LIB', 3);
-INSERT INTO tbalbarantransferenciacabecera (idalbarantransferencia, nalbarantransferencia, idsolicitud, idcentrogestionsolicitante,
+INSERT INTO tbalbarantransferenciacabecera (idalbarantransferencia, nalbarantransferencia, fechaalbaran, idsolicitud, idcentrogestionsolicitante,
                                             idcentrogestionsolicitado, idalmacenorigen, idalmacendestino, idoperario)
-VALUES (190301, 'AT019-1', 190201, 'TPV086', 'TPV086', 'V001ALM', 'V002ALM', 'VEN086');
+VALUES (190301, 'AT019-1', CURRENT_DATE, 190201, 'TPV086', 'TPV086', 'V001ALM', 'V002ALM', 'VEN086');
 INSERT INTO tbalbarantransferencialinea (idalbarantransferencialinea, idalbarantransferencia, idsolicitudlinea, idarticulo, descarticulo,
                                          idcentrogestionorigen, idcentrogestiondestino, idalmacenorigen, idalmacendestino, cantidadtransferida)
 VALUES (190302, 190301, 190202, 'CAJ019-LIB', 'Libro de cocina', 'TPV086', 'TPV086', 'V001ALM', 'V002ALM', 3);
