@@ -33,7 +33,7 @@ ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "NContenedores" in
 ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "NDaa" varchar(25);
 ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "NotaTransportista" varchar(25);
 ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "NotaTransportistaBaseDatos" uuid;
-ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "NumeroCopiasAlbaranes" integer;
+ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "NumeroCopiasAlbaranes" integer DEFAULT 1;
 ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "PedidoCliente" varchar(50);
 ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "PesoBrutoManual" double precision;
 ALTER TABLE "tbAlbaranVentaCabecera" ADD COLUMN IF NOT EXISTS "PesoNetoManual" double precision;
