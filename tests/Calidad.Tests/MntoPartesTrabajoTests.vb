@@ -55,4 +55,23 @@ Partial Public Class MntoMaestroTests
         Assert.AreEqual("Extra", horas.Select("IDHora = 'E'")(0)("DescHora"))
     End Sub
 
+    ''' <summary>
+    ''' The route's work report: a work order of the route planned on a date is listed on that date, and
+    ''' the report of 8 hours gives it a labour line of its share of the time (50 %: 4 hours).
+    ''' </summary>
+    <Test()> Public Sub ElParteDeUnaRutaDaACadaOrdenSuParteDelTiempo()
+        Dim ot As Integer = NuevoID()
+        Insertar(New Cyrinex.Expertis.Business.Mnto.MntoOT(), "IDOT", ot, "NROT", "OTR1-" & ot, "IDRutaOT", "R1", "FechaRealizacion", #4/7/2026#, "Coeficiente", 50.0)
+        Assert.AreEqual(1, New DataEngine().Filter("vFrmPartesOpRutaFechaRuta", New StringFilterItem("Ruta", "R1")).Select("Fecha = #4/7/2026#").Length)
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDRutaOT", "R1"))
+        f.Add(New DateFilterItem("FechaRealizacion", FilterOperator.Equal, #4/7/2026#))
+        Dim ordenes As DataTable = New DataEngine().Filter("vFrmPartesOpRuta", f)
+        Dim info As New Cyrinex.Expertis.Business.Mnto.AltaPartesInfo With {.Tiempo = 8, .ImporteTasa = 25, .IDHora = "N", .IDOperario = "MNTOP1",
+            .IDCategoria = "OF1", .IDOficio = "MEC", .FechaParte = #4/7/2026#, .dtLineasPartes = ordenes.Select("IDOT = " & ot).CopyToDataTable()}
+        ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Mnto.AltaPartesInfo)(AddressOf Cyrinex.Expertis.Business.Mnto.MntoOTControlLinea.ADDPartesRuta, info)
+        Dim lineas As DataTable = New Cyrinex.Expertis.Business.Mnto.MntoOTControlLinea().Filter(New NumberFilterItem("IDOT", ot))
+        Assert.AreEqual(4.0, CDbl(lineas.Rows(0)("TiempoOperario")))
+    End Sub
+
 End Class
