@@ -58,6 +58,31 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' "Reimprimir etiquetas" of OF045-0001 (990450): its selection of work reports (the view
+    ''' vRptEtiquetasEmpaquetado) shows the report 990454, whose 5 good tables at 2 a box make labels of 2, 2 and 1.
+    ''' </summary>
+    <Test()> Public Sub ReimprimirEtiquetasHaceLasDelParteElegido()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MCTLPRODOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {990450}))
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "NtbPiezasCaja").Value = 2
+            Dim partes As List(Of String) = Nothing
+            Pantallas.Accion(form, "Reimprimir etiquetas", Function(f As System.Windows.Forms.Form, texto As String)
+                                                                 Dim g As Janus.Windows.GridEX.GridEX = Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(f, "grid")
+                                                                 partes = Pantallas.Columna(g, "IDOFControl")
+                                                                 g.CheckAllRecords()
+                                                                 Pantallas.Campo(Of System.Windows.Forms.Button)(f, "cmdOk").PerformClick()
+                                                                 Return System.Windows.Forms.DialogResult.OK
+                                                             End Function)
+            CollectionAssert.AreEqual({"990454"}, partes)
+            Dim etiquetas As DataTable = Ayudas.Informe()
+            CollectionAssert.AreEqual({2, 2, 1}, etiquetas.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("Cantidad"))).ToList())
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub UnaOrdenSinRutaNoAdmiteElParteCompleto()
         ' OF045-0003 (990470) has no operation.
         Dim datos As New OFControl.DataActualizarOFCompleta
