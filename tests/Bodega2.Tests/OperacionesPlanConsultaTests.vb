@@ -1,5 +1,6 @@
 ' 005 Bodega: the planned operations' query (Bodega > Operaciones > BDGCIOPERPL) on the side-panel operation
-' control BdgCtrlOperacionGrafico. OPP098-D1 and OPP098-D2 (98_005_BodegaPlanDiagrama) rack T98 from D098A to D098B.
+' control BdgCtrlOperacionGrafico. OPP098-D1 and OPP098-D2 (98_005_BodegaPlanDiagrama) rack T98 from D098A to D098B,
+' OPP098-M1 (99_005_BodegaPlanConfirmacionMasiva) into D098M.
 Partial Public Class BodegaMaestrosTests
 
     Private Shared Function ConsultaPlanificadas() As CIMnto
@@ -27,6 +28,22 @@ Partial Public Class BodegaMaestrosTests
             CollectionAssert.AreEqual(New String() {"D098B"}, destino.AsEnumerable().Select(Function(r) CStr(r("IDDeposito"))).ToArray())
             Dim enD098B As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("tbBdgDepositoVino", New Cyrinex.Expertis.Engine.FilterItem("IDDeposito", "D098B"))
             Assert.AreEqual(300, CDbl(enD098B.Rows(0)("Cantidad")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>"Confirmación masiva" confirms the ticked plan OPP098-M1 (99_005_BodegaPlanConfirmacionMasiva): its real operation racks the wine into D098M.</summary>
+    <Test()> Public Sub ConfirmacionMasivaConfirmaLaPlanificadaMarcada()
+        Dim form As CIMnto = ConsultaPlanificadas()
+        Try
+            Pantallas.Marcar(form, "NOperacionPlan", "OPP098-M1")
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Confirmación masiva", Function(f, texto) DialogResult.OK)
+            Dim plan As DataRow = New Cyrinex.Expertis.Business.Negocio.BdgOperacionPlan().SelOnPrimaryKey("OPP098-M1").Rows(0)
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.Bodega.BdgEstadoOperacionPlan.Confirmado), CInt(plan("Estado")), String.Join(" | ", textos))
+            StringAssert.Contains(CStr(plan("NOperacion")), String.Join(" | ", textos))
+            Dim enD098M As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("tbBdgDepositoVino", New Cyrinex.Expertis.Engine.FilterItem("IDDeposito", "D098M"))
+            Assert.AreEqual(100, CDbl(enD098M.Rows(0)("Cantidad")))
         Finally
             Pantallas.Cerrar()
         End Try
