@@ -57,6 +57,32 @@
         CollectionAssert.Contains(Consulta("CIOFESTLOT", "Lote"), "L045")
     End Sub
 
+    ''' <summary>
+    ''' "Devolver Lotes" of the lot L045 of OF045-0001's boards (10 given, 5 consumed): the 5 left go from
+    ''' the order's warehouse A4ALM to the default one.
+    ''' </summary>
+    <Test()> Public Sub CIOrdenEstructuraLotesDevuelveLoQueQuedaDelLoteAlAlmacenPredeterminado()
+        Dim predeterminado As String = New Parametro().AlmacenPredeterminado()
+        Dim stock As Func(Of String, Double) = Function(almacen) New ArticuloAlmacen().SelOnPrimaryKey("P045-TABLERO", almacen).AsEnumerable().Sum(Function(r) CDbl(r("StockFisico")))
+        Dim enA4ALM As DataTable = New ArticuloAlmacen().SelOnPrimaryKey("P045-TABLERO", "A4ALM")
+        Dim antes As Double = stock(predeterminado)
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CIOFESTLOT"), Cyrinex.Expertis.Engine.UI.CIMnto)
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Pantallas.Marcar(form, "Lote", "L045")
+            Pantallas.Accion(form, "Devolver Lotes", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.Yes)
+            Assert.AreEqual(CDbl(enA4ALM.Rows(0)("StockFisico")) - 5, stock("A4ALM"), 0.0001)
+            Assert.AreEqual(antes + 5, stock(predeterminado), 0.0001)
+        Finally
+            ShellSession.CloseForms()
+            Dim ahora As DataTable = New ArticuloAlmacen().SelOnPrimaryKey("P045-TABLERO", "A4ALM")
+            ahora.Rows(0)("StockFisico") = enA4ALM.Rows(0)("StockFisico")
+            Using TestSession.EnterCall()
+                BusinessHelper.UpdateTable(ahora)
+            End Using
+        End Try
+    End Sub
+
     <Test()> Public Sub CICosteRealOFMuestraLasOrdenesTerminadas()
         CollectionAssert.DoesNotContain(Consulta("CICOSTEREALOF", "NOrden"), "OF045-0001", "only finished orders have a real cost")
     End Sub

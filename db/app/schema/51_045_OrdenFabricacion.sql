@@ -164,11 +164,15 @@ SELECT g."IDOrdenOrigen", g."IDOrden", o."NOrden", o."IDArticulo", a."DescArticu
   LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = p."IDCliente"
  WHERE g."TipoOrigen" = 0;
 
--- The lots given to the orders' components (CIOrdenEstructuraLotes).
+-- The lots given to the orders' components (CIOrdenEstructuraLotes), with what its "Devolver Lotes"
+-- moves back (081 OrdenEstructuraLote.GenerarTransferencia): the lot's article, where it is and what
+-- of it is still there (QAsignada), the order's warehouse (IDAlmacenOF) and its initial lot.
 CREATE OR REPLACE VIEW "VCIOrdenEstructuraLotes" AS
-SELECT l."IDOrdenEstructuraLote", e."IDOrdenEstructura", e."IDOrden", o."NOrden", o."IDArticulo", e."IDComponente",
+SELECT l."IDOrdenEstructuraLote", e."IDOrdenEstructura", e."IDOrden", o."NOrden", e."IDComponente" AS "IDArticulo", e."IDComponente",
        a."DescArticulo" AS "DescComponente", e."Secuencia", l."Lote", l."Ubicacion" AS "UbicacionOperacion",
-       l."Cantidad", l."CantidadConsumida" AS "CantidadConsumidaLote", e."IDAlmacen"
+       l."Cantidad", l."CantidadConsumida" AS "CantidadConsumidaLote", e."IDAlmacen",
+       e."IDAlmacen" AS "IDAlmacenOF", l."Ubicacion", l."LoteInicial",
+       coalesce(l."Cantidad", 0) - coalesce(l."CantidadConsumida", 0) AS "QAsignada"
   FROM "tbOrdenEstructura" e
   JOIN "tbOrdenFabricacion" o ON o."IDOrden" = e."IDOrden"
   JOIN "tbOrdenEstructuraLote" l ON l."IDOrdenEstructura" = e."IDOrdenEstructura"
