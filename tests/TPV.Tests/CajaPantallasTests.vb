@@ -41,6 +41,25 @@ Imports Cyrinex.Expertis.Engine.UI
         Assert.AreEqual(caducidad, CDate(vale.Rows(0)("FechaCaducidad")))
     End Sub
 
+    ''' <summary>
+    ''' "Imprimir Tarjeta / Vale" writes the ticket of VL019-1 with the amount of its issue, which its row
+    ''' takes from the history (frmMntoTPVVale has no amount nor remarks of its own); a machine with no
+    ''' printer stops at the printing, the ticket left written.
+    ''' </summary>
+    <Test()> Public Sub TarjetasYValesImprimeElValeConSuImporte()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("TPVTARJETAS"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {"VL019-1", 190101})
+        System.Windows.Forms.Application.DoEvents()
+        Dim ticket As String = ExpertisApp.Path() & "\" & "AlbaranVtaTPVTicketVale.txt"
+        Try
+            Pantallas.Accion(form, "Imprimir Tarjeta / Vale", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+        Catch ex As System.Drawing.Printing.InvalidPrinterException
+            Dim texto As String = IO.File.ReadAllText(ticket)
+            StringAssert.Contains("VALE: VL019-1", texto)
+            StringAssert.IsMatch("IMPORTE +15[.,]00", texto)
+        End Try
+    End Sub
+
     <Test()> Public Sub SolicitudesDeTransferenciaMuestraLaSolicitudYGuardaSuAlmacenDeDestino()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("SOLTRANS"), SimpleMnto)
         form.NavigateToPrimaryKey(New Object() {190201})

@@ -20,9 +20,11 @@ CREATE VIEW "vFrmTPVVenta" AS
 CREATE VIEW "vFrmMntoTPVAlbaranVentaLinea" AS
     SELECT l.*
       FROM "tbAlbaranVentaLinea" l;
--- The vouchers and cards (MntoTarjetas): each issue or use of a voucher.
+-- The vouchers and cards (MntoTarjetas): each issue or use of a voucher, without its amount and
+-- remarks, which the screen reads from the voucher's history (its printing adds them to the row).
 CREATE VIEW "frmMntoTPVVale" AS
-    SELECT v.*
+    SELECT v."IDVale", v."IDAlbaran", v."FechaCaducidad", v."SaldarTotal", v."Saldado",
+           v."FechaCreacionAudi", v."FechaModificacionAudi", v."UsuarioAudi"
       FROM "tbTPVVale" v;
 -- The cash count's summaries (CIArqueoCaja, CIArqueoCajaTPV): the till's tickets and invoices.
 CREATE VIEW "vFrmTPVAlbRes" AS
