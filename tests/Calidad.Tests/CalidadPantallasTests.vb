@@ -198,7 +198,7 @@
     <TestCase("CIACCPROV", "IDAccionCorrectora", "AC000900")>
     <TestCase("CIACCCLI", Nothing, Nothing)>
     <TestCase("CICCARTPROV", "IDArticulo", "CAL-VALV")>
-    <TestCase("CICALIFSUMINISTRO", "NAlbaran", "AV011-1")>
+    <TestCase("CALSUM", "NAlbaran", "AV011-1")>
     <TestCase("CINUMINCCLI", "IDCliente", "CALCLI")>
     Public Sub UnaConsultaListaSusFilas(ByVal [alias] As String, ByVal columna As String, ByVal valor As String)
         Dim form As CIMnto = DirectCast(Abrir([alias]), CIMnto)

@@ -1,4 +1,4 @@
-' 011 Calidad, the process control screen (MPROCESOCAL): the controls of a production order's steps
+' 011 Calidad, the process control screen (MNTOCTRLPRO): the controls of a production order's steps
 ' against their process plan, generated, filled in through their dialog and deleted.
 <TestFixture()> Public Class ProcesoCalidadTests
 
@@ -12,7 +12,7 @@
     End Sub
 
     Private Shared Function AbrirOrden() As SimpleMnto
-        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MPROCESOCAL"), SimpleMnto)
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MNTOCTRLPRO"), SimpleMnto)
         form.NavigateToPrimaryKey(New Object() {110101})
         Application.DoEvents()
         Return form

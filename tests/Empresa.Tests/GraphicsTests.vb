@@ -27,7 +27,7 @@ Imports Cyrinex.Expertis.Application.ERP.Graphics
     End Function
 
     <Test()> Public Sub GridGraficoMuestraLosGraficosSQLYGuardaUnoNuevo()
-        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("GRAFICOS"), GridMnto)
+        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("GRDGRAPH"), GridMnto)
         Dim graficos As New Graficos
         Try
             Dim grid As Grid = form.Grid

@@ -88,7 +88,7 @@
     End Sub
 
     <Test()> Public Sub MntoArticuloCodificacionMuestraElCodigoYGuardaUnoNuevo()
-        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MARTCODIFICACION"), SimpleMnto)
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MNTOCODART"), SimpleMnto)
         Try
             form.NavigateToPrimaryKey(New Object() {"A4COD"})
             Assert.AreEqual("Código de muebles", form.CurrentRow("DescCodigo"))

@@ -11,7 +11,7 @@
     <OneTimeSetUp()> Public Sub Abrir()
         ShellSession.Open()
         Mensajes.Iniciar()
-        form = DirectCast(ShellSession.OpenProgram("MCOPIARUTAESTR"), SimpleMnto)
+        form = DirectCast(ShellSession.OpenProgram("COPIARUTESTRUC"), SimpleMnto)
     End Sub
 
     <OneTimeTearDown()> Public Sub Cerrar()

@@ -10,7 +10,7 @@
     End Sub
 
     <Test()> Public Sub MntoFormaEnvioMuestraLasFormasYGuardaUnaNueva()
-        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MFORMAENVIO"), GridMnto)
+        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MFE"), GridMnto)
         Try
             CollectionAssert.Contains(Pantallas.Campo(form.Grid, "IDFormaEnvio"), "AGE")
 
@@ -32,7 +32,7 @@
     ' Selecting a shipping method shows its transport details; a detail line added there is saved
     ' with the method's code and a new autonumeric key.
     <Test()> Public Sub LosDetallesSiguenALaFormaSeleccionadaYUnaLineaNuevaRecibeSuClave()
-        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MFORMAENVIO"), GridMnto)
+        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MFE"), GridMnto)
         Dim detalles As Grid = DirectCast(form.Controls.Find("GridDetalles", True)(0), Grid)
         Try
             form.Grid.Row = Pantallas.Campo(form.Grid, "IDFormaEnvio").IndexOf("PRO")

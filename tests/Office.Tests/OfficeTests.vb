@@ -88,7 +88,7 @@ Imports Ol = Microsoft.Office.Interop.Outlook
     End Function
 
     <Test()> Public Sub CalendarioVendedorMuestraSusActividadesYLasSincronizaConOutlook()
-        Dim form As Form = Pantallas.Abrir("CICALVENDEDOR")
+        Dim form As Form = Pantallas.Abrir("CALVEND")
         Pantallas.Campo(Of Object)(form, "AdvIDOperario").Value = "VEN01"
         Pantallas.SinMensajes(Sub() DirectCast(form, CIMntoBase).Execute())
         Dim dt As DataTable = DirectCast(Pantallas.Campo(Of Janus.Windows.Schedule.Schedule)(form, "SchdTareas").DataSource, DataTable)

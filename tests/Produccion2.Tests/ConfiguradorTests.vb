@@ -131,7 +131,7 @@ Imports Cyrinex.Expertis.Business.Configurador
     ''' its default), then its conditions and actions (the legs' quantity by formula C17F1).
     ''' </summary>
     <Test()> Public Sub MntoEvaluadorCargaLasCaracteristicasCondicionesYAccionesDeLaEstructura()
-        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Abrir("CFGEVALUADOR", 991720)
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Abrir("EVALUADOR", 991720)
         Try
             Assert.AreEqual("EV17-1", form.CurrentRow("NEvaluador"))
             Pantallas.Responder(Sub() Pantallas.Comando(form, "Caracteristicas1"), System.Windows.Forms.DialogResult.OK)

@@ -35,7 +35,7 @@
 
     ''' <summary>The screen shows the forecast with its lines and saves its description.</summary>
     <Test()> Public Sub MntoPrevisionMuestraLaPrevisionYGuardaSuDescripcion()
-        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPREVISION"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPREV"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Try
             Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PRV51-A"}))
             Assert.AreEqual("Previsión de escritorios", form.CurrentRow("DescPrevision"))

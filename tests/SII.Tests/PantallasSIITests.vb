@@ -52,7 +52,7 @@ Imports Janus.Windows.GridEX
     End Sub
 
     <Test()> Public Sub ConsultasSIIOfreceLosPeriodosDeLaListaDeCodigos()
-        Dim form As Form = Pantallas.Abrir("CISIICONSULTAS")
+        Dim form As Form = Pantallas.Abrir("CISIIESTADOS")
         Dim periodos As DataTable = DirectCast(CallByName(Pantallas.Control(Of Control)(form, "cmbPeriodo"), "DataSource", CallType.Get), DataTable)
         Dim codigos As List(Of String) = (From r As DataRow In periodos.Rows Select CStr(r("IDCodigo"))).ToList()
         CollectionAssert.IsSubsetOf({"01", "12", "0A"}, codigos)

@@ -80,7 +80,7 @@
 
     <Test()> Public Sub MntoPromocionMuestraSusArticulosRegalosYClientesYGuarda()
         Dim form As SimpleMnto = Nothing
-        Pantallas.SinMensajes(Sub() form = DirectCast(ExpertisApp.OpenForm("MPROMOCION", New StringFilterItem("IDPromocion", "PRO222")), SimpleMnto))
+        Pantallas.SinMensajes(Sub() form = DirectCast(ExpertisApp.OpenForm("PROM", New StringFilterItem("IDPromocion", "PRO222")), SimpleMnto))
         Application.DoEvents()
         Try
             Assert.AreEqual("PRO222", form.CurrentRow("IDPromocion"))

@@ -49,7 +49,7 @@
     End Sub
 
     <Test()> Public Sub EFVDetalladaMuestraLasLineasDelCliente()
-        Dim form As CIMnto = AbrirConsulta("ESTFVDET")
+        Dim form As CIMnto = AbrirConsulta("DFVD")
         Pantallas.Campo(Of AdvSearch)(form, "fwiCliente").Text = "V032CLI"
         Pantallas.SinMensajes(Sub() form.Execute())
         Dim i As Integer = Fila(form.Grid, "IDLineaFactura", "320011")
@@ -59,7 +59,7 @@
     <Test()> Public Sub LasEstadisticasDeAlbaranesMuestranElAlbaranYSuLote()
         CollectionAssert.Contains(Consultar("ESTALBVEN", "NAlbaran"), "AV-V142")
         ShellSession.CloseForms()
-        CollectionAssert.Contains(Consultar("ESTAVDET", "IDLineaAlbaran"), "991421")
+        CollectionAssert.Contains(Consultar("EAVD", "IDLineaAlbaran"), "991421")
         ShellSession.CloseForms()
         CollectionAssert.Contains(Consultar("ESTAVDETLOT", "Lote"), "L142")
     End Sub

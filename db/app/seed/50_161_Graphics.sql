@@ -5,7 +5,7 @@ INSERT INTO tbgraficos (idgrafico, descripcion, comentario, sentencia, tiposente
                         sentenciafiltro1, tipocampofiltro1, predeterminado)
 VALUES (161001, 'Artículos por tipo', 'Número de artículos de cada tipo',
         'SELECT IDTipo, COUNT(*) AS Articulos FROM tbMaestroArticulo WHERE IDTipo IS NOT NULL GROUP BY IDTipo ORDER BY IDTipo',
-        1, 3, NULL, 0, 1, 'Articulo', 'ThemePark', 'GRAFICOS', 'IDTipo', NULL, 'IDTipo = @Filtro1', 1, false),
+        1, 3, NULL, 0, 1, 'Articulo', 'ThemePark', 'GRDGRAPH', 'IDTipo', NULL, 'IDTipo = @Filtro1', 1, false),
        (161002, 'Clientes por país', 'Número de clientes de cada país',
         'SELECT COALESCE(IDPais, '''') AS Pais, COUNT(*) AS Clientes FROM tbMaestroCliente GROUP BY COALESCE(IDPais, '''') ORDER BY 1',
         1, 0, 0, 0, 1, 'Cliente', 'ThemePark', NULL, NULL, NULL, NULL, NULL, false),

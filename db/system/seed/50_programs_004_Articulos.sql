@@ -30,7 +30,7 @@ SELECT standin.seed_program('Maestros', 'Artículos', 'MARTCARACT', 'Caracterís
                             'Cyrinex.Expertis.Application.ERP.Articulos.MntoArticuloCaracteristicas');
 SELECT standin.seed_program('Maestros', 'Artículos', 'MCARACTERISTICA', 'Características', 'Expertis.Application.ERP.Articulos',
                             'Cyrinex.Expertis.Application.ERP.Articulos.MntoCaracteristica');
-SELECT standin.seed_program('Maestros', 'Artículos', 'MARTCODIFICACION', 'Codificación de Artículos', 'Expertis.Application.ERP.Articulos',
+SELECT standin.seed_program('Maestros', 'Artículos', 'MNTOCODART', 'Codificación de Artículos', 'Expertis.Application.ERP.Articulos',
                             'Cyrinex.Expertis.Application.ERP.Articulos.MntoArticuloCodificacion');
 SELECT standin.seed_program('Maestros', 'Artículos', 'MTIPOESTRUCTURA', 'Tipos de Estructura', 'Expertis.Application.ERP.Articulos',
                             'Cyrinex.Expertis.Application.ERP.Articulos.MntoTipoEstructuras');

@@ -19,4 +19,4 @@ SELECT standin.seed_program('Producción', 'Configurador', 'CFGCARACT', 'Caracte
 SELECT standin.seed_program('Producción', 'Configurador', 'CFGFAMILIA', 'Familias de Configuración', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoFamiliaConfig');
 SELECT standin.seed_program('Producción', 'Configurador', 'ANRTICULOCONFIG', 'Estructura Configurable', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoEstructuraConfig');
 SELECT standin.seed_program('Producción', 'Configurador', 'CFGRUTA', 'Ruta Configurable', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoRutaConfig');
-SELECT standin.seed_program('Producción', 'Configurador', 'CFGEVALUADOR', 'Evaluador', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoEvaluador');
+SELECT standin.seed_program('Producción', 'Configurador', 'EVALUADOR', 'Evaluador', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoEvaluador');

@@ -101,7 +101,7 @@ SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001', t.text
 ON CONFLICT DO NOTHING;
 
 -- The salesperson calendars (their Outlook synchronisation is 133 GlobalActionsOffice's).
-SELECT standin.seed_program('Empresa', 'CRM', 'CICALVENDEDOR', 'Calendario de Vendedores', 'Expertis.Application.ERP.Empresa',
+SELECT standin.seed_program('Empresa', 'CRM', 'CALVEND', 'Calendario de Vendedores', 'Expertis.Application.ERP.Empresa',
                             'Cyrinex.Expertis.Application.ERP.Empresa.CICalendarioVendedor');
 SELECT standin.seed_program('Empresa', 'CRM', 'CICALCITASVENDEDOR', 'Calendario de Citas', 'Expertis.Application.ERP.Empresa',
                             'Cyrinex.Expertis.Application.ERP.Empresa.CICalendarioCitasVendedor');

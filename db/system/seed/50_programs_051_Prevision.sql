@@ -1,6 +1,6 @@
 -- 051 Prevision: the sales/production forecasts screen under Producción > Planificación, and the
 -- forecast types its combo lists (enumtpTipoPrevision).
-SELECT standin.seed_program('Producción', 'Planificación', 'MPREVISION', 'Previsiones', 'Expertis.Application.ERP.Prevision', 'Cyrinex.Expertis.Application.ERP.Prevision.MntoPrevision');
+SELECT standin.seed_program('Producción', 'Planificación', 'MPREV', 'Previsiones', 'Expertis.Application.ERP.Prevision', 'Cyrinex.Expertis.Application.ERP.Prevision.MntoPrevision');
 INSERT INTO xenumerate (nombenum, nombmiembro, valor)
 VALUES ('enumtpTipoPrevision', 'Articulo', 0), ('enumtpTipoPrevision', 'Cliente', 1), ('enumtpTipoPrevision', 'ArticuloCliente', 2),
        ('enumtpTipoPrevision', 'Zona', 3), ('enumtpTipoPrevision', 'ClienteTipoFamiliaSubFamilia', 4),

@@ -19,7 +19,7 @@ SELECT standin.seed_program('SII', 'Envíos', 'CISIICOBROS', 'SII Cobros Emitido
                             'Expertis.Application.ERP.SII', 'Cyrinex.Expertis.Application.ERP.SII.CICobrosEmitidos');
 SELECT standin.seed_program('SII', 'Envíos', 'CISIICOBMETALICO', 'SII Cobros en Metálico',
                             'Expertis.Application.ERP.SII', 'Cyrinex.Expertis.Application.ERP.SII.CICobrosMetalico');
-SELECT standin.seed_program('SII', 'Consultas', 'CISIICONSULTAS', 'Consultas SII',
+SELECT standin.seed_program('SII', 'Consultas', 'CISIIESTADOS', 'Consultas SII',
                             'Expertis.Application.ERP.SII', 'Cyrinex.Expertis.Application.ERP.SII.CIConsultasSII');
 SELECT standin.seed_program('SII', 'Configuración', 'SIILISTASCOD', 'Listas de Códigos SII',
                             'Expertis.Application.ERP.SII', 'Cyrinex.Expertis.Application.ERP.SII.MntoListasCodigos');

@@ -2,7 +2,7 @@
 -- Ventas > Estadísticas.
 SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTFACVEN', 'Estadística de Facturas de Venta', 'Expertis.Application.ERP.EstadisticaVentas',
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EstFacVen');
-SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTFVDET', 'Estadística Detallada de Facturas de Venta', 'Expertis.Application.ERP.EstadisticaVentas',
+SELECT standin.seed_program('Ventas', 'Estadísticas', 'DFVD', 'Estadística Detallada de Facturas de Venta', 'Expertis.Application.ERP.EstadisticaVentas',
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EFVDetallada');
 SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTFVUNI', 'Facturas de Venta por Unidad', 'Expertis.Application.ERP.EstadisticaVentas',
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EFVUnidad');
@@ -14,7 +14,7 @@ SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTCLTEFV', 'Facturas de
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EstClteFV');
 SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTALBVEN', 'Estadística de Albaranes de Venta', 'Expertis.Application.ERP.EstadisticaVentas',
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EstAlbVen');
-SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTAVDET', 'Estadística Detallada de Albaranes de Venta', 'Expertis.Application.ERP.EstadisticaVentas',
+SELECT standin.seed_program('Ventas', 'Estadísticas', 'EAVD', 'Estadística Detallada de Albaranes de Venta', 'Expertis.Application.ERP.EstadisticaVentas',
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EAVDetallada');
 SELECT standin.seed_program('Ventas', 'Estadísticas', 'ESTAVDETLOT', 'Albaranes de Venta por Lote', 'Expertis.Application.ERP.EstadisticaVentas',
                             'Cyrinex.Expertis.Application.ERP.EstadisticaVentas.EAVLoteDetallada');

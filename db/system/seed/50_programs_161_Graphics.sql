@@ -10,7 +10,7 @@ SELECT standin.seed_entity('CuadroMandoComponentes', 'tbCuadroMandoComponentes',
                            'Cyrinex.Expertis.Business.General.CuadroMandoComponentes', 'Expertis.Business.General', NULL,
                            '{IDConfig,Col,Row}');
 
-SELECT standin.seed_program('Empresa', 'Gráficos', 'GRAFICOS', 'Gráficos', 'Expertis.Application.ERP.Graphics',
+SELECT standin.seed_program('Empresa', 'Gráficos', 'GRDGRAPH', 'Gráficos', 'Expertis.Application.ERP.Graphics',
                             'Cyrinex.Expertis.Application.ERP.Graphics.GridGrafico');
 SELECT standin.seed_program('Empresa', 'Gráficos', 'CIGRAPH', 'Consulta de Gráficos', 'Expertis.Application.ERP.Graphics',
                             'Cyrinex.Expertis.Application.ERP.Graphics.CIGrafico');
@@ -34,7 +34,7 @@ SELECT standin.seed_program('Empresa', 'Gráficos', a.alias, a.caption, 'Experti
                ('DIAGCMDTPV', 'Cuadro de Mando TPV')) AS a (alias, caption);
 SELECT standin.seed_program('Empresa', 'Gráficos', 'CURVAEDAD', 'Gráfico de Curva de Edad', 'Expertis.Application.ERP.Graphics',
                             'Cyrinex.Expertis.Application.ERP.Graphics.CICurvaEdad');
-SELECT standin.seed_program('Empresa', 'Gráficos', 'EVALDESEMPENO', 'Evaluación del Desempeño', 'Expertis.Application.ERP.Graphics',
+SELECT standin.seed_program('Empresa', 'Gráficos', 'CIEVALGRAF', 'Evaluación del Desempeño', 'Expertis.Application.ERP.Graphics',
                             'Cyrinex.Expertis.Application.ERP.Graphics.CIEvaluacionDesempeno');
 SELECT standin.seed_program('Empresa', 'Gráficos', 'GRAFRECURSO', 'Gráfico de Recursos', 'Expertis.Application.ERP.Graphics',
                             'Cyrinex.Expertis.Application.ERP.Graphics.FrmGraficoRecurso');

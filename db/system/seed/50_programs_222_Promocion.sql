@@ -4,5 +4,5 @@ SELECT standin.seed_entity('PromocionLinea', 'tbPromocionLinea', 'Cyrinex.Expert
                            'Expertis.Business.Negocio', NULL, '{IDPromocionLinea}', '{IDPromocion,IDArticulo}');
 SELECT standin.seed_entity('PromocionRegalo', 'tbPromocionRegalo', 'Cyrinex.Expertis.Business.Negocio.PromocionRegalo',
                            'Expertis.Business.Negocio', NULL, '{IDPromocionRegalo}', '{IDPromocionLinea,IDArticuloRegalo}');
-SELECT standin.seed_program('Ventas', 'Promociones', 'MPROMOCION', 'Promociones', 'Expertis.Application.ERP.Promocion',
+SELECT standin.seed_program('Ventas', 'Promociones', 'PROM', 'Promociones', 'Expertis.Application.ERP.Promocion',
                             'Cyrinex.Expertis.Application.ERP.Promocion.MntoPromocion');

@@ -1,6 +1,6 @@
 -- 011 Calidad: the quality process control screen (controls of the production orders' steps against
 -- their process guideline lines) and the states of a control's checks.
-SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'MPROCESOCAL', 'Control de Proceso', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.MntoProcesoCalidad');
+SELECT standin.seed_program('Calidad y mantenimiento', 'Calidad', 'MNTOCTRLPRO', 'Control de Proceso', 'Expertis.Application.ERP.Calidad', 'Cyrinex.Expertis.Application.ERP.Calidad.MntoProcesoCalidad');
 INSERT INTO xenumerate (nombenum, nombmiembro, valor)
 VALUES ('EstadoControlOperacion', 'Pendiente', 0), ('EstadoControlOperacion', 'Correcto', 1), ('EstadoControlOperacion', 'Incorrecto', 2)
 ON CONFLICT DO NOTHING;
