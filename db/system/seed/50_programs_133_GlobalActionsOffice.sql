@@ -1,8 +1,8 @@
 -- 133 GlobalActionsOffice: the Outlook synchronisation actions. "Sincronizar con Outlook" of the
 -- companies' screen (ActionSincronizarCuentas: the dialog chooses the account's or the user's
 -- activities and contact persons) and of the visits' query (AccionSincronizarActividad: the
--- selected activity). ActionSincronizarTarea belongs to the works' screen (044), which has no
--- program row yet.
+-- selected activity). ActionSincronizarTarea's row is on the projects' screen (044's MGEO,
+-- 83_programs_Alias41.sql).
 INSERT INTO xaction (idaction, descaction, assembly, class, actionprogramtype, imagen, groupindex, orderingroup)
 VALUES (md5('xaction:ActionSincronizarCuentas')::uuid, 'Sincronizar con Outlook',
         'Expertis.Application.ERP.GlobalActionsOffice', 'Cyrinex.Expertis.Application.ERP.GlobalActionsOffice.ActionSincronizarCuentas', 0, NULL, 0, 0),
