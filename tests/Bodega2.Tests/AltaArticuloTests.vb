@@ -62,4 +62,18 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>"Abrir Codificación" opens the articles' coding (MNTOCODART) on the row's coding scheme (issue 41).</summary>
+    <Test()> Public Sub AltaArticuloAbreLaCodificacionDeLaFila()
+        Dim form As CIMnto = AltaArticulo("V080")
+        Try
+            form.Grid.Row = Pantallas.Fila(form.Grid, "IDComponente", "B080-2024")
+            Dim abrir As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Codificación")
+            Pantallas.SinMensajes(Sub() abrir.ActionSub.Invoke())
+            Dim codificacion As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTOCODART")
+            Assert.AreEqual("C080", codificacion.CurrentRow("IDCodigo"))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class

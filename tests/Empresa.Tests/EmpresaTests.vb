@@ -22,4 +22,17 @@
         Next
         Assert.IsEmpty(errores)
     End Sub
+    ' The salesperson's "Abrir Calendario Vendedor" opens the salespeople's calendar (CALVEND) on the
+    ' operator it hands on (issue 41).
+    <Test()> Public Sub ElVendedorAbreSuCalendario()
+        Try
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("VENDEDOR"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"VEN01"}))
+            CollectionAssert.IsEmpty(Pantallas.Accion(form, "Abrir Calendario Vendedor", Function(f, t) DialogResult.OK))
+            Dim calendario As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "CALVEND")
+            Assert.AreEqual("VEN01", CStr(Pantallas.Campo(Of AdvSearch)(calendario, "AdvIDOperario").Value))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
 End Class

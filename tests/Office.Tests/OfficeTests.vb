@@ -192,4 +192,14 @@ Imports Ol = Microsoft.Office.Interop.Outlook
         End Try
     End Sub
 
+    ' The projects' screen (044's MGEO) holds the tasks' synchronisation as its action row (issue 41).
+    <Test()> Public Sub LosProyectosSincronizanSusTareasDesdeSuAccion()
+        Dim form As FormBase = Nothing
+        Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("MGEO"), FormBase), DialogResult.OK)
+        Dim accion As ActionInfo = form.FormActions.OfType(Of ActionInfo)().Single(Function(a) a.ClassName.EndsWith(".ActionSincronizarTarea"))
+        Dim textos As List(Of String) = Confirmar(Sub() accion.Execute(form.EntityName, form.ProgramInfo.ProgramID, Registro("IDObra", Obra)))
+        Assert.That(textos.Last(), Does.Contain("finalizada"))
+        Assert.AreEqual(1, CitasDe(Tarea).Count)
+    End Sub
+
 End Class

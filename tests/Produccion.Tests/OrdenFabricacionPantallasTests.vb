@@ -166,4 +166,17 @@
         End Try
     End Sub
 
+    ' The order's "Generar control de proceso" opens, by the alias the screen names (issue 41), the
+    ' process control of the order (MNTOCTRLPRO, filtered by its IDOrden).
+    <Test()> Public Sub LaOrdenAbreSuControlDeProceso()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
+            CollectionAssert.IsEmpty(Pantallas.Accion(form, "Generar control de proceso", Function(f, t) System.Windows.Forms.DialogResult.OK))
+            Dim control As Cyrinex.Expertis.Engine.UI.SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTOCTRLPRO")
+            Assert.AreEqual(IDOrden, CInt(control.CurrentRow("IDOrden")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class

@@ -58,6 +58,15 @@ Imports Janus.Windows.GridEX
         CollectionAssert.IsSubsetOf({"01", "12", "0A"}, codigos)
     End Sub
 
+    ' A screen's "Consulta ... SII(Hacienda)" opens the agency's queries (CISIIESTADOS) on the tab of
+    ' its kind of records (issues 41, 43).
+    <Test()> Public Sub LaConsultaDeBienesInversionAbreLasConsultasSIIEnSuPestana()
+        Dim form As FormBase = DirectCast(Pantallas.Abrir("CISIIBIENESINV"), FormBase)
+        CollectionAssert.IsEmpty(Pantallas.Accion(form, "Consulta Bienes Inversión SII(Hacienda)", Function(f, t) DialogResult.OK))
+        Dim consulta As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "CISIIESTADOS")
+        Assert.AreEqual("TabPageFacturasInversion", DirectCast(consulta, CIConsultasSII).TabLibrosRegistro.SelectedTab.Key)
+    End Sub
+
     <Test()> Public Sub ListasCodigosMuestraLaListaYGuardaUnCodigoNuevo()
         Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("SIILISTASCOD"), SimpleMnto)
         Try

@@ -130,4 +130,50 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The DUA actions of the purchase invoices (issue 41), on an invoice that is itself a DUA invoice
+    ''' (its NReferencia) and holds no DUA: "Asociar Factura DUA" refuses it, "Desasociar Factura DUA"
+    ''' says it has none.
+    ''' </summary>
+    <Test()> Public Sub LasAccionesDUADeLasFacturasDeCompraSeEjecutan()
+        Dim f As New Cyrinex.Expertis.Business.Negocio.FacturaCompraCabecera
+        Dim c As DataTable = f.SelOnPrimaryKey(18711)
+        c.Rows(0)("NReferencia") = "DUA187"
+        f.Update(c)
+        Try
+            Dim form As CIMnto = Consultar("CIACTFACTCOMPRA")
+            form.CheckRecord(Pantallas.Campo(form.Grid, "NFactura").IndexOf("FC187-1"))
+            Application.DoEvents()
+            CollectionAssert.AreEqual(New String() {"No se puede asociar un DUA a una Factura DUA (Referencia)"},
+                                      Pantallas.Responder(Sub() Pantallas.Comando(form, "Asociar Factura DUA").PerformClick(), DialogResult.OK))
+            CollectionAssert.AreEqual(New String() {"La factura no tiene asociado un DUA."},
+                                      Pantallas.Responder(Sub() Pantallas.Comando(form, "Desasociar Factura DUA").PerformClick(), DialogResult.OK))
+        Finally
+            c = f.SelOnPrimaryKey(18711)
+            c.Rows(0)("NReferencia") = DBNull.Value
+            f.Update(c)
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>The declared suppliers' "Validar Documento Identificativo" checks the suppliers' documents and shows the log (issue 41).</summary>
+    <Test()> Public Sub LaAccionDeLosProveedoresMuestraElLogDeSusDocumentos()
+        Dim form As CIMnto = DirectCast(ShellSession.OpenProgram("CIFICHPROV"), CIMnto)
+        Try
+            Dim accion As ActionInfo = form.FormActions.OfType(Of ActionInfo)().Single(Function(a) a.ClassName.EndsWith(".DocumentoIdentificativoProveedor"))
+            Dim proveedores As New DataTable
+            proveedores.Columns.Add("IDProveedor", GetType(String))
+            proveedores.Rows.Add("P015PRV")
+            Dim log As Cyrinex.Expertis.Application.ERP.CommonClasses.frmMostrarLog = Nothing
+            Pantallas.Responder(Sub() accion.Execute(form.EntityName, form.ProgramInfo.ProgramID, proveedores),
+                                Function(f As Form)
+                                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.CommonClasses.frmMostrarLog Then log = DirectCast(f, Cyrinex.Expertis.Application.ERP.CommonClasses.frmMostrarLog)
+                                    Return If(log Is Nothing, DialogResult.No, DialogResult.OK)
+                                End Function)
+            Assert.IsNotNull(log, "the log is shown")
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class

@@ -131,4 +131,19 @@
         End Try
     End Sub
 
+    ' "Consulta Precios Albaranes" and "Consulta Precios Facturas" open the detailed statistics of sales
+    ' notes (EAVD) and invoices (DFVD) on the order's customer (issues 41, 43).
+    <Test()> Public Sub LasConsultasDePreciosAbrenLasEstadisticasDelCliente()
+        Try
+            Dim form As SimpleMnto = Pedido(IDPedido)
+            For Each c As String() In {New String() {"Consulta Precios Albaranes", "EAVD"}, New String() {"Consulta Precios Facturas", "DFVD"}}
+                Pantallas.Accion(form, c(0), Function(f, t) DialogResult.OK)
+                Dim consulta As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = c(1))
+                Assert.AreEqual("PV047CLI", Pantallas.Campo(Of AdvSearch)(consulta, "fwiCliente").Text, c(1))
+            Next
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class

@@ -139,4 +139,39 @@
                 CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDAlbaran"), CStr(IDAlbaran))
     End Sub
 
+    Private Shared Sub Sql(ByVal texto As String)
+        Using TestSession.EnterCall()
+            AdminData.Execute(texto, ExecuteCommand.ExecuteNonQuery, False)
+        End Using
+    End Sub
+
+    ' The carriers' notes' "Abrir Transportista" opens the ways of shipping (MFE) on the note's own (issue 41).
+    <Test()> Public Sub NotaTransportistaAbreLaFormaDeEnvioDelAlbaran()
+        Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO' WHERE IDAlbaran = 990021")
+        Try
+            Dim form As CIMnto = DirectCast(Pantallas.Abrir("NOTATRANSP"), CIMnto)
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaNota").Value = Nothing
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaDAA").Value = Nothing
+            Pantallas.SinMensajes(Sub() form.Execute())
+            form.Grid.Row = Pantallas.Fila(form.Grid, "IDAlbaran", CStr(IDAlbaran))
+            Dim abrir As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Transportista")
+            Pantallas.SinMensajes(Sub() abrir.ActionSub.Invoke())
+            Dim formas As GridMnto = ShellSession.Shell.MdiChildren.OfType(Of GridMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MFE")
+            CollectionAssert.Contains(Pantallas.Columna(formas.Grid, "IDFormaEnvio"), "PRO")
+        Finally
+            Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = NULL WHERE IDAlbaran = 990021")
+        End Try
+    End Sub
+
+    ' The delivery note's XML send (029 clsEnviarAlbaranXMLTLR) is an action row of the sales notes' screen (issue 41).
+    <Test()> Public Sub ElEnvioXMLDelAlbaranSeEjecutaDesdeElAlbaran()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
+        Dim accion As ActionInfo = form.FormActions.OfType(Of ActionInfo)().Single(Function(a) a.ClassName.EndsWith(".clsEnviarAlbaranXMLTLR"))
+        Dim albaran As New DataTable
+        albaran.Columns.Add("IDAlbaran", GetType(Integer))
+        albaran.Rows.Add(form.CurrentRow("IDAlbaran"))
+        Pantallas.SinMensajes(Sub() accion.Execute(form.EntityName, form.ProgramInfo.ProgramID, albaran))
+    End Sub
+
 End Class
