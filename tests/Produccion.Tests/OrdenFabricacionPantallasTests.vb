@@ -166,14 +166,18 @@
         End Try
     End Sub
 
-    ' The order's "Generar control de proceso" opens, by the alias the screen names (issue 41), the
-    ' process control of the order (MNTOCTRLPRO, filtered by its IDOrden).
-    <Test()> Public Sub LaOrdenAbreSuControlDeProceso()
+    ' The order's actions open, by the aliases the screen names (issue 41), the process control of the
+    ' order (MNTOCTRLPRO, filtered by its IDOrden) and its components' orders (GENOFCOMP, handed its
+    ' IDOrden and NOrden).
+    <Test()> Public Sub LaOrdenAbreSuControlDeProcesoYSusOrdenesDeComponentes()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
             CollectionAssert.IsEmpty(Pantallas.Accion(form, "Generar control de proceso", Function(f, t) System.Windows.Forms.DialogResult.OK))
             Dim control As Cyrinex.Expertis.Engine.UI.SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTOCTRLPRO")
             Assert.AreEqual(IDOrden, CInt(control.CurrentRow("IDOrden")))
+            Pantallas.Accion(form, "Generación OF Componentes.", Function(f, t) System.Windows.Forms.DialogResult.OK)
+            Dim componentes As Cyrinex.Expertis.Engine.UI.CIMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.CIMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "GENOFCOMP")
+            Assert.AreEqual("OF045-0001", Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(componentes, "AdvNOrden").Text)
         Finally
             Pantallas.Cerrar()
         End Try
