@@ -804,7 +804,7 @@ Public Class FacturacionElectronica
         Dim StoreCert As String = ExpertisApp.ExecuteTask(Of Object, String)(AddressOf Business.General.FacturaElec.GetLastCerID, New Object)
 
         If IntOpcionGen >= 1 Then
-            Dim store As New X509Certificates.X509Store("MY", X509Certificates.StoreLocation.CurrentUser)
+            Dim store As New X509Certificates.X509Store("My", X509Certificates.StoreLocation.CurrentUser)
             store.Open(OpenFlags.ReadOnly)
 
             If Length(StoreCert) = 0 Then
@@ -1200,7 +1200,7 @@ Public Class FacturacionElectronica
         IntCont1 = 0
 
         Dim CertColl As X509Certificate2Collection
-        Dim store As New X509Certificates.X509Store("MY", X509Certificates.StoreLocation.CurrentUser)
+        Dim store As New X509Certificates.X509Store("My", X509Certificates.StoreLocation.CurrentUser)
         Dim StoreCert As String = String.Empty
 
         If ExpertisApp.ExecuteTask(Of Object, Boolean)(AddressOf Business.General.FacturaElec.GetUseLastCert, New Object) Then
@@ -1330,7 +1330,7 @@ Public Class FacturacionElectronica
         Try
 
             Dim CertColl As X509Certificate2Collection
-            Dim store As New X509Certificates.X509Store("MY", X509Certificates.StoreLocation.CurrentUser)
+            Dim store As New X509Certificates.X509Store("My", X509Certificates.StoreLocation.CurrentUser)
             Dim StoreCert As String = String.Empty
 
             If ExpertisApp.ExecuteTask(Of Object, Boolean)(AddressOf Business.General.FacturaElec.GetUseLastCert, New Object) Then
@@ -1444,7 +1444,7 @@ Public Class FacturacionElectronica
     ''' </summary>
     Public Shared Function VerificarCertificados() As Object
         'Recuperar lista de certificados 
-        Dim Store As New X509Certificates.X509Store("MY", X509Certificates.StoreLocation.CurrentUser)
+        Dim Store As New X509Certificates.X509Store("My", X509Certificates.StoreLocation.CurrentUser)
         Store.Open(OpenFlags.ReadOnly)
         Dim strMessage As String = String.Empty
         Dim i As Integer = 1
@@ -1462,7 +1462,7 @@ Public Class FacturacionElectronica
 
     Public Shared Sub VerificarCertificadoSelUsuario()
         Dim CertColl As X509Certificate2Collection
-        Dim store As New X509Certificates.X509Store("MY", X509Certificates.StoreLocation.CurrentUser)
+        Dim store As New X509Certificates.X509Store("My", X509Certificates.StoreLocation.CurrentUser)
         store.Open(OpenFlags.ReadOnly)
         CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", _
                                                            "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
@@ -1556,7 +1556,7 @@ Public Class FacturacionElectronica
         Try
 
             Dim CertColl As X509Certificate2Collection
-            Dim store As New X509Certificates.X509Store("MY", X509Certificates.StoreLocation.CurrentUser)
+            Dim store As New X509Certificates.X509Store("My", X509Certificates.StoreLocation.CurrentUser)
             Dim StoreCert As String = String.Empty
 
             If ExpertisApp.ExecuteTask(Of Object, Boolean)(AddressOf Business.General.FacturaElec.GetUseLastCert, New Object) Then

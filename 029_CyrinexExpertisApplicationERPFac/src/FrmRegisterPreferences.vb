@@ -62,7 +62,7 @@ Public Class frmRegisterPreferences
             ULblDescCertificado.Text = MyCertificate.Issuer
         Else
             If Length(MyDtDatosPrefer.Rows(0)("HuellaCertificado")) > 0 Then
-                Store = New Security.Cryptography.X509Certificates.X509Store("MY", Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
+                Store = New Security.Cryptography.X509Certificates.X509Store("My", Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
                 Store.Open(Security.Cryptography.X509Certificates.OpenFlags.ReadOnly)
                 ' The search runs in the current user's personal store by thumbprint, and
                 ' validOnly False also matches certificates that fail chain validation.

@@ -426,7 +426,7 @@ Partial Public Class GaiaNetExchange
 #Region " Certificado GAIA "
 
     Public Shared Function GetCertificateGaia() As X509Certificate2
-        Dim CertStore As New X509Store("MY", StoreLocation.CurrentUser)
+        Dim CertStore As New X509Store("My", StoreLocation.CurrentUser)
         CertStore.Open(OpenFlags.ReadOnly)
 
 

@@ -109,10 +109,10 @@ namespace LorraVel
             return StringResponse.Make<StringResponse>(false, "Usuario o contraseña incorrectos.");
         }
 
-        /// <summary>The certificate that signs what is sent: one of the user's personal store ("MY", as the program opens it).</summary>
+        /// <summary>The certificate that signs what is sent: one of the user's personal store ("My").</summary>
         public void setThumbprint(string thumbprint)
         {
-            var store = new X509Store("MY", StoreLocation.CurrentUser);
+            var store = new X509Store("My", StoreLocation.CurrentUser);
             store.Open(OpenFlags.ReadOnly);
             try
             {

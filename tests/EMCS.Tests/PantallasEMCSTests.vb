@@ -22,7 +22,7 @@ Imports Cyrinex.Expertis.Engine.UI
     <Test()> Public Sub BdgMntoDAASEnviaElDAAIntracomunitarioYDespuesSuAnulacion()
         ' The screen takes the certificate only among the ones Mono validates; where it doesn't, it
         ' would ask through Windows' picker, which Mono lacks.
-        If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
+        Assert.IsNull(mAgencia.SinConfianza, "Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
         Dim id As Guid = Agencia.NuevoDAA("DAA025-T1")
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
         Try
@@ -45,7 +45,7 @@ Imports Cyrinex.Expertis.Engine.UI
 
     ' The same for an internal e-DA (a movement inside the country: IE115, its cancellation IE110).
     <Test()> Public Sub BdgMntoDAASEnviaElDAAInternoYDespuesSuAnulacion()
-        If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
+        Assert.IsNull(mAgencia.SinConfianza, "Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
         Dim id As Guid = Agencia.NuevoDAA("DAAI025-T1", "e7100000-0000-0000-0000-000000000002")
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
         Try
@@ -71,7 +71,7 @@ Imports Cyrinex.Expertis.Engine.UI
     ' sent with the user's certificate, the agency closes the movement and the document keeps the
     ' receipt and its electronic certificate.
     <Test()> Public Sub ElCertificadoDeRecepcionDeUnDAAInternoDadoEnSuDialogoLoCierra()
-        If mAgencia.SinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
+        Assert.IsNull(mAgencia.SinConfianza, "Mono no valida aquí el certificado de la prueba: " & mAgencia.SinConfianza)
         Dim id As Guid = Agencia.NuevoDAA("DAAI025-T2", "e7100000-0000-0000-0000-000000000002")
         Dim log As Cyrinex.Expertis.Business.General.LogProcess = New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS().EnvioDAAInterno(id, "DAAI025-T2")
         Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))

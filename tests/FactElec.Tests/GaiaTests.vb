@@ -51,9 +51,9 @@
         Return Pantallas.Campo(Of Grid)(form, "GrdDatosGAIA")
     End Function
 
-    ''' <summary>Runs on the user's personal store (as the program names it, "MY") and on the trusted roots.</summary>
+    ''' <summary>Runs on the user's personal store ("My") and on the trusted roots.</summary>
     Private Shared Sub Almacenes(ByVal accion As Action(Of X509Store))
-        For Each nombre As String In {"MY", "Root"}
+        For Each nombre As String In {"My", "Root"}
             Dim s As New X509Store(nombre, StoreLocation.CurrentUser)
             s.Open(OpenFlags.ReadWrite)
             accion(s)

@@ -68,14 +68,13 @@
     ''' </summary>
     <Test()> Public Sub ImpresionFacturas_GeneraFirmaYEnviaElPdf()
         Dim dirPdf As String = Path.Combine(Carpeta, "PDF")
-        ' The certificate goes into the store the program opens, "MY" (a store name Windows reads
-        ' in any case and Mono does not), and its private key as Mono's certmgr puts it there
-        ' (Mono keeps the keys apart, and X509Store.Add stores no key).
+        ' The certificate goes into the user's personal store ("My"), and its private key as Mono's
+        ' certmgr puts it there (Mono keeps the keys apart, and X509Store.Add stores no key).
         Dim cert As X509Certificate2 = CertificadoPrueba.Crear("B03600000", "Facturas electrónicas")
         Dim pfx As String = Path.Combine(Carpeta, "firma.pfx")
         File.WriteAllBytes(pfx, cert.Export(X509ContentType.Pfx, "factelec"))
         Certmgr("-importKey -c -p factelec My """ & pfx & """")
-        Dim almacen As New X509Store("MY", StoreLocation.CurrentUser)
+        Dim almacen As New X509Store("My", StoreLocation.CurrentUser)
         almacen.Open(OpenFlags.ReadWrite)
         almacen.Add(New X509Certificate2(cert.Export(X509ContentType.Cert)))
         Sql("UPDATE tbParametro SET Valor = '" & dirPdf & "' WHERE IDParametro = 'DIRFACELEC'")

@@ -38,10 +38,10 @@ Imports System.Security.Cryptography.X509Certificates
         If mCarpeta IsNot Nothing AndAlso IO.Directory.Exists(mCarpeta) Then IO.Directory.Delete(mCarpeta, True)
     End Sub
 
-    ''' <summary>Every test sends with the run's certificate: where Mono doesn't validate it, it can't run.</summary>
+    ''' <summary>Every test sends with the run's certificate, which the program's lookup must find among the valid ones.</summary>
     <SetUp()> Public Sub ConCertificadoValido()
         Dim sinConfianza As String = CertificadoPrueba.SinConfianza(mCertificado)
-        If sinConfianza IsNot Nothing Then Assert.Inconclusive("Mono no valida aquí el certificado de la prueba: " & sinConfianza)
+        Assert.IsNull(sinConfianza, "Mono no valida aquí el certificado de la prueba: " & sinConfianza)
     End Sub
 
     ''' <summary>The ledger opened from its menu item and queried (its first query's NIF message answered, see README).</summary>

@@ -67,8 +67,8 @@ namespace Expertis.TestSupport
 
         /// <summary>
         /// Why the program's search by serial number among the valid certificates of the user's
-        /// personal store would not find this one on this machine (the chain's status and the trust
-        /// file), or null when it finds it.
+        /// personal store would not find this one on this machine (the store does not list it, or the
+        /// chain's status and the trust file), or null when it finds it.
         /// </summary>
         public static string SinConfianza(X509Certificate2 c)
         {
@@ -77,6 +77,7 @@ namespace Expertis.TestSupport
             try
             {
                 if (s.Certificates.Find(X509FindType.FindBySerialNumber, c.SerialNumber, true).Count > 0) return null;
+                if (s.Certificates.Find(X509FindType.FindBySerialNumber, c.SerialNumber, false).Count == 0) return "el almacén personal no lo lista";
             }
             finally { s.Close(); }
             using (var chain = new X509Chain())
