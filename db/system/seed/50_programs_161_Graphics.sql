@@ -39,7 +39,7 @@ SELECT standin.seed_program('Empresa', 'Gráficos', 'CIEVALGRAF', 'Evaluación d
 SELECT standin.seed_program('Empresa', 'Gráficos', 'GRAFRECURSO', 'Gráfico de Recursos', 'Expertis.Application.ERP.Graphics',
                             'Cyrinex.Expertis.Application.ERP.Graphics.FrmGraficoRecurso');
 SELECT standin.seed_program('Empresa', 'Gráficos', 'FRMGRAFICO', 'Gráfico', 'Expertis.Application.ERP.Graphics',
-                            'Cyrinex.Expertis.Application.ERP.Graphics.frmGrafico');
+                            'Cyrinex.Expertis.Application.ERP.Graphics.FrmGrafico');
 
 INSERT INTO xenumerate (nombenum, nombmiembro, valor)
 VALUES ('enumTipoGrafico', 'Pie', 0), ('enumTipoGrafico', 'Line', 1), ('enumTipoGrafico', 'Area', 2),
