@@ -61,8 +61,8 @@
     <OneTimeTearDown()> Public Sub Cerrar()
         Try
             Smtp.Dispose()
-            Sql("UPDATE tbParametro SET Valor = 'FacturaElectronica\PDF' WHERE IDParametro = 'DIRFACELEC'")
-            Sql("UPDATE tbFicherosModeloDetalle SET RutaFichero = 'FacturaElectronica\XML' WHERE IDTipoFichero = 'FACTURAE'")
+            Sql("UPDATE tbParametro SET Valor = '/tmp/FacturaElectronica/PDF' WHERE IDParametro = 'DIRFACELEC'")
+            Sql("UPDATE tbFicherosModeloDetalle SET RutaFichero = '/tmp/FacturaElectronica/XML' WHERE IDTipoFichero = 'FACTURAE'")
             Sql("UPDATE tbFacturaVentaCabecera SET DirecFacturaPDF = NULL, DirecCorreoPDF = NULL WHERE IDFactura = " & IDFactura)
             Sql("DELETE FROM tbMaestroCorreos WHERE IDCorreo <> 29001 AND Entidad = 'Cliente'")
             If Directory.Exists(Carpeta) Then Directory.Delete(Carpeta, True)

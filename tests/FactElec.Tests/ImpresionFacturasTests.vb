@@ -109,7 +109,7 @@
         Finally
             almacen.Remove(cert)
             almacen.Close()
-            Sql("UPDATE tbParametro SET Valor = 'FacturaElectronica\PDF' WHERE IDParametro = 'DIRFACELEC'")
+            Sql("UPDATE tbParametro SET Valor = '/tmp/FacturaElectronica/PDF' WHERE IDParametro = 'DIRFACELEC'")
             Sql("UPDATE tbParametro SET Valor = '0' WHERE IDParametro = 'FEULTCERT'")
             Sql("UPDATE tbParametro SET Valor = '' WHERE IDParametro = 'FEIDCERT'")
             Sql("UPDATE tbFacturaVentaCabecera SET DirecFacturaPDF = NULL, DirecCorreoPDF = NULL WHERE IDFactura = 320001")
