@@ -10,8 +10,8 @@ namespace Janus.Windows.GridEX
     public enum ButtonAppearance { Button, Default, Empty, Flat, Gradient, Office2003, Regular, Standard }
     public enum AggregateFunction { None, Sum, Average, Count, Min, Max, ValueCount, StdDeviation }
     public enum ComboStyle { Combo, DropDown, DropDownList, List }
-    public enum EditType { NoEdit, TextBox, AutoComplete, Calendar, CalendarCombo, CheckBox, Combo, Custom, Default, DropDownList, Editable, ImageList, MultiColumnCombo, MultiColumnDropDown, NoTextEdit, ValueList, CalendarDropDown, ComboDropDownList, MaskEdit, MaskedEdit, MemoBox, MultiLineTextBox, NumericEdit }
-    public enum ButtonStyle { AlwaysVisible, AutoEdit, Automatic, BrowseButton, BrowseEllipsis, BrowseEllipsisButton, Button, ButtonCell, ButtonEmbedded, Custom, DropDown, DropDownButton, EditButton, Ellipsis, EllipsisButton, EmbeddedControl, Image, NoBorder, NoBorders, NoButton, None, PushButton, TextBox, ButtonCombo, Default }
+    public enum EditType { NoEdit, TextBox, AutoComplete, Calendar, CalendarCombo, CheckBox, Combo, Custom, Default, DropDownList, Editable, ImageList, MultiColumnCombo, MultiColumnDropDown, NoTextEdit, ValueList, CalendarDropDown, ComboDropDownList, MaskEdit, MaskedEdit, MemoBox, MultiLineTextBox, NumericEdit, DropDown }
+    public enum ButtonStyle { AlwaysVisible, AutoEdit, Automatic, BrowseButton, BrowseEllipsis, BrowseEllipsisButton, Button, ButtonCell, ButtonEmbedded, Custom, DropDown, DropDownButton, EditButton, Ellipsis, EllipsisButton, EmbeddedControl, Image, NoBorder, NoBorders, NoButton, None, PushButton, TextBox, ButtonCombo, Default, Link }
     public enum GridArea { Address, Cards, Cell, CellButton, CellCalendarButton, CellChildren, CellDropDown, CellEditorControl, CellValue, Column, ColumnButton, ColumnButtonArea, ColumnHeader, Content, ContextMenu, Data, DropDown, ExpandableCell, FilterRow, GroupByArea, GroupRow, Header, HeaderRow, ImageCell, InsertEditCell, NewRecordRow, NewRowCell, Record, RecordArea, RecordNavigator, RecordOrColumnHeader, RecordPlusHeader, RecordPreview, RecordRow, RecordSelector, RecordSelectorArea, Records, Row, RowHeader, RowIndicator, TopBorder, AfterHeader, BeforeHeader, Caption, CardCell, GroupByBox, GroupByBoxArea, HeaderCell, RecordsField, TotalRow,
         // The row selector at the left of a row is the row header the grid reports.
         RowSelector = RowHeader,
@@ -19,7 +19,7 @@ namespace Janus.Windows.GridEX
         Cells = Cell }
     public enum NumericEditNullBehavior { AllowDBNull, AllowNull, BlanksControlValueAndHasErrorSetToNothing, ClearAlways, DBNull, Empty, EmptyString, KeepNull, Null, ResetValue, SetDBNullValue, SetToDBNull, SetToMinValue, StrictNull, UseEmptyStringForNull, ValidateZeroForValidValues, Value, ValueIsNull, Zero, ZeroOrNothing, ZeroValue, Nothing = Null }
     public enum TextAlignment { Empty, Near, Center, Far }
-    public enum ColumnType { Text, Button, CheckBox, Image, ImageAndText, TextBox }
+    public enum ColumnType { Text, Button, CheckBox, Image, ImageAndText, TextBox, Link }
     public enum RowType { Record, NewRecord, GroupHeader, GroupFooter, TotalRow, TableHeader, FilterRow }
     public enum BorderStyle { Default, Flat, None, Fixed3D, FixedSingle }
     public enum VisualStyle { Standard, Office2003, Office2007, VS2005 }
@@ -50,11 +50,11 @@ namespace Janus.Windows.GridEX
     public enum ImageHorizontalAlignment { Empty, Near, Center, Far }
     public enum FormatMode { UseIFormattable }
     public enum FocusStyle { None }
-    public enum EditTarget { Cell, EditText, Value }
+    public enum EditTarget { Cell, EditText, Value, Text }
     public enum EditMode { EditOff, EditOn }
     public enum ColumnAutoSizeMode { DisplayedCellsAndHeader }
     public enum BackgroundGradientMode { WindowsXP }
     public enum AlphaMode { UseAlpha }
     public enum ImageVerticalAlignment { Empty, Near, Center, Far }
-    public enum FilterEditType { Dropdown }
+    public enum FilterEditType { Dropdown, TextBox }
 }

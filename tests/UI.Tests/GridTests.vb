@@ -219,6 +219,17 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnDisenoConUnaListaDesplegableYUnFiltroDeTextoSeCargaConSusTiposDeEdicion()
+        grid.DesignTimeLayout = New GridEXLayout With {.LayoutString = "<GridEXLayoutData><DropDowns Collection=""true""><DropDown0 ID=""Lineas""><RootTable><Columns Collection=""true""><Column0 ID=""IDLinea""><DataMember>IDLinea</DataMember><Key>IDLinea</Key></Column0></Columns></RootTable><DisplayMember>IDLinea</DisplayMember><ValueMember>IDLinea</ValueMember></DropDown0></DropDowns>" &
+            "<RootTable><Columns Collection=""true""><Column0 ID=""IDLinea""><DataMember>IDLinea</DataMember><Key>IDLinea</Key><EditType>DropDown</EditType><DropDown>Lineas</DropDown><Position>0</Position></Column0>" &
+            "<Column1 ID=""Descripcion""><DataMember>Descripcion</DataMember><Key>Descripcion</Key><EditType>TextBox</EditType><FilterEditType>TextBox</FilterEditType><Position>1</Position></Column1></Columns></RootTable></GridEXLayoutData>"}
+        Mostrar()
+        Assert.AreEqual("DropDown", grid.Columns("IDLinea").EditType.ToString())
+        Assert.AreSame(grid.DropDowns("Lineas"), grid.Columns("IDLinea").DropDown)
+        Assert.AreEqual("TextBox", grid.Columns("Descripcion").EditType.ToString())
+        Assert.AreEqual("TextBox", grid.Columns("Descripcion").FilterEditType.ToString())
+    End Sub
+
     <Test()> Public Sub LasMarcasSeGuardanYSeRecuperanAlVolverACargarLosDatos()
         grid.UseCheck = True
         grid.KeyField = "IDLinea"
