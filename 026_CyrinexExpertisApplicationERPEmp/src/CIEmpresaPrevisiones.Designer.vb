@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CIEmpresaPrevisiones
     Inherits Cyrinex.Expertis.Engine.UI.CIMntoBase
 
