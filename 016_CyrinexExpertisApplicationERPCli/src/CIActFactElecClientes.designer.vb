@@ -1,4 +1,5 @@
 Option Compare Text
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CIActFactElecClientes
   Inherits Cyrinex.Expertis.Engine.UI.CIMnto
 
