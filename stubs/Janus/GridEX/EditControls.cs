@@ -307,7 +307,7 @@ namespace Janus.Windows.GridEX.EditControls
         {
             if (!resetting) return;
             resetting = false;
-            if (!(lastValue == null || lastValue is DBNull)) Value = lastValue; else CheckValueChanged();
+            if (!(lastValue == null || lastValue is DBNull)) Value = lastValue; else { cb.SelectedIndex = -1; CheckValueChanged(); }
         }
 
         // A value set on a combo with no data source that its list doesn't hold is kept as it was set (as the
