@@ -179,6 +179,17 @@
         Assert.AreEqual("", id.FormatString & "")
     End Sub
 
+    ''' <summary>Columns added with no key, only their DataMember (as 007's frmSelGenAnalisis adds them), are
+    ''' bound and show their field's values.</summary>
+    <Test()> Public Sub LasColumnasSinClaveMuestranElCampoDeSuDataMember()
+        Dim descripcion As New GridEXColumn With {.DataMember = "Descripcion"}
+        grid.RootTable.Columns.Add(descripcion)
+        grid.RootTable.Columns.Add(New GridEXColumn With {.DataMember = "Importe"})
+        Mostrar()
+
+        Assert.AreEqual("Dos", grid.GetRow(1).Cells(descripcion).Value)
+    End Sub
+
     <Test()> Public Sub UnDisenoGuardadoSeRecuperaConSusColumnasTotalesYOrden()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "UI.Tests-" & Guid.NewGuid().ToString("N") & ".xml")
         Try

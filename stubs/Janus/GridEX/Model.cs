@@ -168,7 +168,7 @@ namespace Janus.Windows.GridEX
         protected override void OnClearComplete() { Changed?.Invoke(this, EventArgs.Empty); }
     }
 
-    /// <summary>A column of a grid table, found by key.</summary>
+    /// <summary>A column of a grid table, found by key (a column added with none has the key "", found by none).</summary>
     public partial class GridEXColumn : ICloneable
     {
         internal GridEXTable table;
@@ -194,7 +194,7 @@ namespace Janus.Windows.GridEX
 
         void Changed(bool structural) { if (table != null) table.OnColumnChanged(this, structural); }
 
-        public string Key { get { return key; } set { key = value; if (dataMember == null) dataMember = value; Changed(true); } }
+        public string Key { get { return key ?? ""; } set { key = value; if (dataMember == null) dataMember = value; Changed(true); } }
         public string Caption { get { return caption ?? key; } set { caption = value; Changed(false); } }
         public string DataMember { get { return dataMember; } set { dataMember = value; Changed(true); } }
         public string Name { get { return key; } set { Key = value; } }
@@ -337,7 +337,7 @@ namespace Janus.Windows.GridEX
         {
             get
             {
-                if (key == null) return null;
+                if (string.IsNullOrEmpty(key)) return null;
                 foreach (var c in items) if (string.Equals(c.Key, key, StringComparison.OrdinalIgnoreCase)) return c;
                 return null;
             }
