@@ -260,6 +260,12 @@ ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "DomicilioFiscal" bool
 ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "EMCS" boolean DEFAULT false;
 ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "CodigoTipoDestino" integer;
 ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "TipoDestinoInterno" varchar(25);
+-- The address's EMCS data (frmDatosEMCS, the address grid's "Datos EMCS").
+ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "DuracionTransporte" varchar(25);
+ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "EMCSDestinatario" boolean DEFAULT false;
+ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "EMCSLugarEntrega" boolean DEFAULT false;
+ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "EMCSAutoridadAgroalimentaria" varchar(25);
+ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "EMCSAduanaExportacion" varchar(25);
 ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "Activo" boolean DEFAULT true;
 ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "CodigoEDI" varchar(25);
 ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "IDUDExpedicion" varchar(10);
