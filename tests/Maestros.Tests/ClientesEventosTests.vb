@@ -231,6 +231,48 @@
         End Try
     End Sub
 
+    ' With the winery's management on (BODEGAS), the EMCS data typed in an address's "Datos EMCS" dialog
+    ' are saved with the address and shown again when the dialog is next opened.
+    <Test()> Public Sub LosDatosEMCSDeLaDireccionSeGuardanConElla()
+        Dim bodegas As String = Parametro("BODEGAS", "1")
+        Dim d As New ClienteDireccion
+        Dim vistos As New List(Of Object)
+        Dim datosEMCS = Sub(rellenar As Boolean)
+                            Dim direcciones As Grid = Campo(Of Grid)(Abrir("C016CLI"), "jngDirecciones")
+                            direcciones.Row = 0
+                            Dim accion As Cyrinex.Expertis.Engine.UI.Action = direcciones.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Datos EMCS")
+                            Global.Expertis.ScreenSupport.Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
+                                Function(f As Form, texto As String) As DialogResult
+                                    vistos.Add(Campo(Of Cyrinex.Expertis.Engine.UI.TextBox)(f, "txtDuracionTrans").Text)
+                                    vistos.Add(Campo(Of Cyrinex.Expertis.Engine.UI.CheckBox)(f, "chkDestinatario").Checked)
+                                    vistos.Add(Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cbxTipoDestino").Value)
+                                    If Not rellenar Then Return DialogResult.Cancel
+                                    Campo(Of Cyrinex.Expertis.Engine.UI.TextBox)(f, "txtDuracionTrans").Text = "2 días"
+                                    Campo(Of Cyrinex.Expertis.Engine.UI.CheckBox)(f, "chkDestinatario").Checked = True
+                                    Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cbxTipoDestino").Value = 2
+                                    Campo(Of Cyrinex.Expertis.Engine.UI.Button)(f, "OKButton").PerformClick()
+                                    Return DialogResult.OK
+                                End Function)
+                        End Sub
+        Try
+            datosEMCS(True)
+            Global.Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() DirectCast(Global.Expertis.ScreenSupport.ShellSession.Shell.ActiveMdiChild, SimpleMnto).UpdateData())
+            Dim r As DataRow = d.SelOnPrimaryKey(160001).Rows(0)
+            Assert.AreEqual({"2 días", True, False, 2}, {r("DuracionTransporte"), r("EMCSDestinatario"), r("EMCSLugarEntrega"), r("CodigoTipoDestino")})
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            datosEMCS(False)
+            Assert.AreEqual({"", False, Nothing, "2 días", True, 2}, vistos.ToArray())
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Restaurar("BODEGAS", bodegas)
+            Dim dt As DataTable = d.SelOnPrimaryKey(160001)
+            dt.Rows(0)("DuracionTransporte") = DBNull.Value
+            dt.Rows(0)("EMCSDestinatario") = False
+            dt.Rows(0)("CodigoTipoDestino") = DBNull.Value
+            d.Update(dt)
+        End Try
+    End Sub
+
     ' The client types' screen (MTIPOCLIENTE) offers the reasons of no insurance in its grid's
     ' drop-down and saves a new type with the one chosen.
     <Test()> Public Sub MntoTiposClienteGuardaElMotivoNoAsegurado()
