@@ -195,7 +195,9 @@ Public Class MntoGeneraOfDePedido
 
         With Me.Grid
 
-            If CType(e, CheckedEventArgs).CheckState = CheckStates.Checked Then
+            ' The checking event carries the row's state before the change (GridBase.CheckRecord):
+            ' Unchecked is a row being checked.
+            If CType(e, CheckedEventArgs).CheckState = CheckStates.Unchecked Then
                 ' The quantity to make is the negated available stock, so a line with QDisponible
                 ' -40 gives 40. A positive QDisponible gives a negative quantity, which is changed
                 ' only when the minimum-lot parameter is on.
