@@ -313,6 +313,7 @@ Public Class MntoOFsComponentes
                 drCrear("ParamMaterial") = drGrid("ParamMaterial")
                 drCrear("ParamTerminado") = drGrid("ParamTerminado")
                 drCrear("FechaInicio") = drGrid("FechaInicio")
+                drCrear("FechaFin") = drGrid("FechaFin")
                 drCrear("Origen") = enumofoTipoOrigen.Componentes
                 drCrear("IDOrden") = drGrid("IDOrden")
                 drCrear("NOrden") = drGrid("NOrden")

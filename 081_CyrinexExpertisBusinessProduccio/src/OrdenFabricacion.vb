@@ -947,6 +947,7 @@ Public Class OrdenFabricacion
         dtResult.Columns.Add("IDTipoEstructura", GetType(String))
         dtResult.Columns.Add("IDEstructura", GetType(String))
         dtResult.Columns.Add("FechaInicio", GetType(Date))
+        dtResult.Columns.Add("FechaFin", GetType(Date))
 
         Return dtResult
     End Function
@@ -1010,12 +1011,14 @@ Public Class OrdenFabricacion
                     rowNew("IDEstructura") = row("IDEstructura")
                     ' A root component starts its lead time before the order's FechaInicio. A
                     ' child component starts its own lead time before its parent's start,
-                    ' counted on the company calendar.
+                    ' counted on the company calendar; each ends (FechaFin, which the order
+                    ' creation gives its order) when the one it goes into starts.
                     If row("idpadre") = 0 Then
                         Dim data2 As New CalendarioEmpresa.DatosOperFechaCalen
                         data2.Fecha = dtOF.Rows(0)("FechaInicio")
                         data2.Plazo = QAFabricar
                         rowNew("FechaInicio") = ProcessServer.ExecuteTask(Of CalendarioEmpresa.DatosOperFechaCalen, Date)(AddressOf CalendarioEmpresa.RestarFechaCalendario, data2, services)
+                        rowNew("FechaFin") = data2.Fecha
                     Else
                         fila = dv.Find(row("idpadre"))
                         ' If the parent is not found, FechaInicio stays null for this row.
@@ -1024,6 +1027,7 @@ Public Class OrdenFabricacion
                             data2.Fecha = dv(fila)("FechaInicio")
                             data2.Plazo = QAFabricar
                             rowNew("FechaInicio") = ProcessServer.ExecuteTask(Of CalendarioEmpresa.DatosOperFechaCalen, Date)(AddressOf CalendarioEmpresa.RestarFechaCalendario, data2, services)
+                            rowNew("FechaFin") = data2.Fecha
                         End If
                     End If
                     dtDefDT.Rows.Add(rowNew)

@@ -64,4 +64,31 @@
         End Try
     End Sub
 
+    ' An order of 4 tables whose board (3 a table) is made in the factory explodes into 12 boards to
+    ' make; their order is made from the order's components, and the explosion then has none left to make.
+    <Test()> Public Sub LaExplosionDeLaOrdenCreaLaOrdenDeSuComponenteFabricado()
+        Dim tablero As String = Fabricado(Componente(mAlmacen, 100, 2), 2)
+        Dim mesa As String = Fabricado(tablero, 3)
+        Dim orden As DataRow = OrdenCreada(CrearOF(mesa, mAlmacen, 4, enumofoTipoOrigen.ofPedido, "PV-COMP"))
+        Try
+            Dim params As New Hashtable
+            params.Add("IDOrden", orden("IDOrden"))
+            params.Add("NOrden", orden("NOrden"))
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = Nothing
+            Pantallas.SinMensajes(Sub() form = DirectCast(Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm("GENOFCOMP", Nothing, params), Cyrinex.Expertis.Engine.UI.CIMnto))
+            CollectionAssert.AreEqual({tablero}, Pantallas.Columna(form.Grid, "IDComponente"))
+            Assert.AreEqual(12, CDbl(form.Grid.GetRow(0).Cells("QAFabricar").Value))
+            Pantallas.Marcar(form, "IDComponente", tablero)
+
+            Pantallas.Accion(form, "Ejecutar Proceso", AddressOf SinAbrirLaOrden)
+
+            Dim ordenes As DataTable = New OrdenFabricacion().Filter(New StringFilterItem("IDArticulo", tablero))
+            Assert.AreEqual(1, ordenes.Rows.Count)
+            Assert.AreEqual(12, CDbl(ordenes.Rows(0)("QFabricar")))
+            Assert.AreEqual(0, CDbl(form.Grid.GetRow(0).Cells("QAFabricar").Value))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
