@@ -52,11 +52,16 @@
             Assert.AreEqual(12, CDbl(form.Grid.GetRow(0).Cells("QFabricar").Value))
 
             Pantallas.Accion(form, "Crear Ordenes", Function(f, t) System.Windows.Forms.DialogResult.Yes)
-            Pantallas.Accion(Abierta("MGOFSDC"), "Generar Ordenes", AddressOf SinAbrirLaOrden)
+            ' A quantity typed in the orders to create works its dates out again, and is the order's.
+            Dim crear As Cyrinex.Expertis.Engine.UI.CIMnto = Abierta("MGOFSDC")
+            crear.Grid.GetRow(0).Cells("FechaFin").Value = DBNull.Value
+            Pantallas.Escribir(crear.Grid, 0, "QFabricar", "20")
+            Assert.AreEqual(Today.AddDays(30), CDate(crear.Grid.GetRow(0).Cells("FechaFin").Value), "no lead time: it ends on its delivery date")
+            Pantallas.Accion(crear, "Generar Ordenes", AddressOf SinAbrirLaOrden)
 
             Dim ordenes As DataTable = New OrdenFabricacion().Filter(New StringFilterItem("IDArticulo", art))
             Assert.AreEqual(1, ordenes.Rows.Count)
-            Assert.AreEqual(12, CDbl(ordenes.Rows(0)("QFabricar")))
+            Assert.AreEqual(20, CDbl(ordenes.Rows(0)("QFabricar")))
             Dim origen As DataTable = New OrdenFabricacionOrigen().Filter(New NumberFilterItem("IDOrden", ordenes.Rows(0)("IDOrden")))
             Assert.AreEqual("PV" & idPedido, origen.Rows(0)("NOrigen"))
         Finally
