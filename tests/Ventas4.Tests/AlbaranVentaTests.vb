@@ -174,4 +174,21 @@
         Pantallas.SinMensajes(Sub() accion.Execute(form.EntityName, form.ProgramInfo.ProgramID, albaran))
     End Sub
 
+    <Test()> Public Sub ImprimirDocumentacionLeeLosTiposDeEtiquetaYAbreElInformeDelAlbaran()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
+        ' The print dialog reads the label types (their default for containers) and is accepted as it opens.
+        Dim textos As List(Of String) = Pantallas.Accion(form, "Imprimir Documentación",
+            Function(f As Form, texto As String)
+                If TypeOf f Is Cyrinex.Expertis.Application.ERP.AlbaranVenta.frmImprimir Then Pantallas.Control(Of System.Windows.Forms.Button)(f, "cmdOk").PerformClick()
+                Return DialogResult.OK
+            End Function)
+        CollectionAssert.AreEqual({"Imprimir Documentación"}, textos)
+        ' The note's report prints the note: its run wrote the note to the printing auxiliary table.
+        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().FullName = "Cyrinex.Expertis.Engine.UI.ReportViewer")
+        Dim informe As Report = Pantallas.Campo(Of Report)(Pantallas.Campo(Of Object)(visor, "mReportManager"), "mReport")
+        Dim filas As DataTable = New DataEngine().Filter("xPrintingAuxiliarTable", New GuidFilterItem("IdProcess", informe.ProcessID))
+        CollectionAssert.AreEqual({IDAlbaran}, (From r As DataRow In filas.Rows Select CInt(r("NumericLink"))).ToList())
+    End Sub
+
 End Class
