@@ -6,7 +6,7 @@ Partial Public Class AlbaranVentaBulto
     End Function
 
     ''' <summary>
-    ''' A note's packing list to save: its packages (Bultos: IDLineaAlbaran, NEmbalaje, Cantidad, one
+    ''' A note's packing list to save: its packages (Bultos: IDLineaAlbaran, NEmbalaje, NContenedor, Cantidad, one
     ''' row a package) and the note lines they were made from.
     ''' </summary>
     <Serializable()> Public Class DataGuardarPackingList
@@ -39,6 +39,7 @@ Partial Public Class AlbaranVentaBulto
                 dr("IDAlbaran") = data.IDAlbaran
                 dr("IDLineaAlbaran") = b("IDLineaAlbaran")
                 dr("NEmbalaje") = b("NEmbalaje")
+                dr("NContenedor") = b("NContenedor")
                 dr("Cantidad") = Nz(b("Cantidad"), 0)
                 dt.Rows.Add(dr)
             Next

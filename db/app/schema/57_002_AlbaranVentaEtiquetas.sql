@@ -6,3 +6,11 @@ ALTER TABLE "tbMaestroTipoEtiqueta" ADD COLUMN IF NOT EXISTS "PredeterminadaCaja
 ALTER TABLE "tbMaestroTipoEtiqueta" ADD COLUMN IF NOT EXISTS "Informe" varchar(50);
 ALTER TABLE "tbMaestroTipoEtiqueta" ADD COLUMN IF NOT EXISTS "Filas" integer DEFAULT 0;
 ALTER TABLE "tbMaestroTipoEtiqueta" ADD COLUMN IF NOT EXISTS "Columnas" integer DEFAULT 0;
+
+-- The units a container of the article holds, and those a box and a container hold for a customer
+-- (FuncionesEtiqueta DatosPacking: the customer's first, else the article's); the container each
+-- package of a note's packing list goes in (frmPackingList, GenerarPacking).
+ALTER TABLE "tbMaestroArticulo" ADD COLUMN IF NOT EXISTS "QContenedor" double precision DEFAULT 0;
+ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "QEmbalaje" double precision DEFAULT 0;
+ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "QContenedor" double precision DEFAULT 0;
+ALTER TABLE "tbAlbaranVentaBulto" ADD COLUMN IF NOT EXISTS "NContenedor" integer;
