@@ -14,3 +14,58 @@ ALTER TABLE "tbMaestroArticulo" ADD COLUMN IF NOT EXISTS "QContenedor" double pr
 ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "QEmbalaje" double precision DEFAULT 0;
 ALTER TABLE "tbArticuloCliente" ADD COLUMN IF NOT EXISTS "QContenedor" double precision DEFAULT 0;
 ALTER TABLE "tbAlbaranVentaBulto" ADD COLUMN IF NOT EXISTS "NContenedor" integer;
+
+-- What the note's labels print that nothing kept: the article's safety and regulation marks and the
+-- person to ask for at the delivery address.
+ALTER TABLE "tbMaestroArticulo" ADD COLUMN IF NOT EXISTS "Seguridad" boolean DEFAULT false;
+ALTER TABLE "tbMaestroArticulo" ADD COLUMN IF NOT EXISTS "Reglamentacion" boolean DEFAULT false;
+ALTER TABLE "tbMaestroArticulo" ADD COLUMN IF NOT EXISTS "SeguridadReglamentacion" boolean DEFAULT false;
+ALTER TABLE "tbClienteDireccion" ADD COLUMN IF NOT EXISTS "NombreContacto" varchar(100);
+
+-- The box labels of a note (FuncionesEtiqueta ComprobarPackingList, DataTableEtiCaja): for each line
+-- of its packing list and quantity a box holds, the number of boxes (NumEtiqueta), with the line's
+-- article, lot and place, the customer's reference and the delivery address.
+CREATE OR REPLACE VIEW "vFrmAlbaranVentaBultoCaja" AS
+    SELECT b."IDAlbaran", b."IDLineaAlbaran", l."IDArticulo", coalesce(l."DescArticulo", a."DescArticulo") AS "DescArticulo",
+           l."Lote", l."Ubicacion", l."Revision", c."FechaAlbaran", c."PedidoCliente",
+           cl."DescCliente", cl."ReferenciaProveedor", cl."IDContCodBarras", ac."RefCliente", ac."DescRefCliente",
+           b."Cantidad" AS "CantidadET", count(*)::integer AS "NumEtiqueta",
+           coalesce(a."PesoNeto", 0) AS "PesoNeto", coalesce(a."PesoBruto", 0) AS "PesoBruto",
+           d."Direccion", d."CodPostal", d."Poblacion", d."Provincia"
+      FROM "tbAlbaranVentaBulto" b
+      JOIN "tbAlbaranVentaLinea" l ON l."IDLineaAlbaran" = b."IDLineaAlbaran"
+      JOIN "tbAlbaranVentaCabecera" c ON c."IDAlbaran" = b."IDAlbaran"
+      JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbArticuloCliente" ac ON ac."IDArticulo" = l."IDArticulo" AND ac."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbClienteDireccion" d ON d."IDDireccion" = c."IDDireccion"
+     GROUP BY b."IDAlbaran", b."IDLineaAlbaran", l."IDArticulo", l."DescArticulo", a."DescArticulo", l."Lote", l."Ubicacion",
+              l."Revision", c."FechaAlbaran", c."PedidoCliente", cl."DescCliente", cl."ReferenciaProveedor", cl."IDContCodBarras",
+              ac."RefCliente", ac."DescRefCliente", b."Cantidad", a."PesoNeto", a."PesoBruto",
+              d."Direccion", d."CodPostal", d."Poblacion", d."Provincia";
+
+-- The container labels of a note (DataTableEtiContenedor): for each container of its packing list
+-- and line in it, its boxes (NumeroCajas) and units (QServida), the note's number of containers
+-- (CantidadPalet), with the article and the delivery address.
+CREATE OR REPLACE VIEW "vFrmAlbaranVentaBultoContenedor" AS
+    SELECT b."IDAlbaran", b."NContenedor" AS "NumeroContenedor", b."IDLineaAlbaran", l."IDArticulo",
+           coalesce(l."DescArticulo", a."DescArticulo") AS "DescArticulo", l."Lote", l."Revision", c."FechaAlbaran", c."PedidoCliente",
+           cl."DescCliente", cl."ReferenciaProveedor", cl."IDContCodBarras", cl."Email", ac."RefCliente", ac."DescRefCliente",
+           count(*)::integer AS "NumeroCajas", sum(b."Cantidad") AS "QServida",
+           (SELECT count(DISTINCT t."NContenedor") FROM "tbAlbaranVentaBulto" t WHERE t."IDAlbaran" = b."IDAlbaran")::integer AS "CantidadPalet",
+           coalesce(a."PesoNeto", 0) AS "PesoNeto", coalesce(a."PesoBruto", 0) AS "PesoBruto",
+           a."Seguridad", a."Reglamentacion", a."SeguridadReglamentacion",
+           d."Direccion", d."CodPostal", d."Poblacion", d."Provincia", p."DescPais", d."Telefono", d."NombreContacto"
+      FROM "tbAlbaranVentaBulto" b
+      JOIN "tbAlbaranVentaLinea" l ON l."IDLineaAlbaran" = b."IDLineaAlbaran"
+      JOIN "tbAlbaranVentaCabecera" c ON c."IDAlbaran" = b."IDAlbaran"
+      JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbArticuloCliente" ac ON ac."IDArticulo" = l."IDArticulo" AND ac."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbClienteDireccion" d ON d."IDDireccion" = c."IDDireccion"
+      LEFT JOIN "tbMaestroPais" p ON p."IDPais" = d."IDPais"
+     GROUP BY b."IDAlbaran", b."NContenedor", b."IDLineaAlbaran", l."IDArticulo", l."DescArticulo", a."DescArticulo", l."Lote",
+              l."Revision", c."FechaAlbaran", c."PedidoCliente", cl."DescCliente", cl."ReferenciaProveedor", cl."IDContCodBarras",
+              cl."Email", ac."RefCliente", ac."DescRefCliente", a."PesoNeto", a."PesoBruto", a."Seguridad", a."Reglamentacion",
+              a."SeguridadReglamentacion", d."Direccion", d."CodPostal", d."Poblacion", d."Provincia", p."DescPais", d."Telefono",
+              d."NombreContacto";
