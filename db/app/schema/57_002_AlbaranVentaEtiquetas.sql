@@ -69,3 +69,16 @@ CREATE OR REPLACE VIEW "vFrmAlbaranVentaBultoContenedor" AS
               cl."Email", ac."RefCliente", ac."DescRefCliente", a."PesoNeto", a."PesoBruto", a."Seguridad", a."Reglamentacion",
               a."SeguridadReglamentacion", d."Direccion", d."CodPostal", d."Poblacion", d."Provincia", p."DescPais", d."Telefono",
               d."NombreContacto";
+
+-- The carrier's note of the notes (MntoAlbaranVenta "Imprimir Documentación", NotaTransportista):
+-- each note with its customer, address, shipping method and carrier's note number, its boxes and
+-- gross weight; the range of notes and dates a grouped line covers is left for the code to fill.
+CREATE OR REPLACE VIEW "vRptNotaTransportistaAgrupada" AS
+    SELECT c."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCliente", cl."DescCliente", cl."CifCliente",
+           c."IDDireccion", d."Direccion", d."CodPostal", d."Poblacion", d."Provincia", c."IDFormaEnvio", c."NotaTransportista",
+           coalesce(c."NBultos", 0) AS "totcajas", coalesce(c."PesoBrutoManual", c."PesoBruto", 0) AS "PesoBrutoTotal",
+           CAST(NULL AS integer) AS "IDAlbaranDesde", CAST(NULL AS integer) AS "IDAlbaranHasta",
+           CAST(NULL AS timestamp) AS "FechaDesde", CAST(NULL AS timestamp) AS "FechaHasta"
+      FROM "tbAlbaranVentaCabecera" c
+      LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbClienteDireccion" d ON d."IDDireccion" = c."IDDireccion";
