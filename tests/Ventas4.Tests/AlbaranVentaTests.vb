@@ -191,4 +191,11 @@
         CollectionAssert.AreEqual({IDAlbaran}, (From r As DataRow In filas.Rows Select CInt(r("NumericLink"))).ToList())
     End Sub
 
+    <Test()> Public Sub LasEtiquetasDeCajaDeUnAlbaranSonSusBultosPorCantidad()
+        ' The packing list of note AV-E099 (db/app/seed of 099 Etiquetas): boxes of 10, 10 and 5 of its line.
+        Dim cajas As DataTable = New DataEngine().Filter("vFrmAlbaranVentaBultoCaja", New NumberFilterItem("IDAlbaran", 990991), Nothing, "CantidadET DESC", False, False)
+        CollectionAssert.AreEqual({"10x2", "5x1"}, (From r As DataRow In cajas.Rows Select CDbl(r("CantidadET")) & "x" & CInt(r("NumEtiqueta"))).ToList())
+        Assert.AreEqual(1, New DataEngine().Filter("vFrmAlbaranVentaBultoContenedor", New NumberFilterItem("IDAlbaran", 990991), Nothing, Nothing, False, False).Rows.Count)
+    End Sub
+
 End Class
