@@ -38,4 +38,15 @@ Partial Public Class DiarioTests
         Assert.AreEqual(0, DirectCast(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(asiento, "Grid").DataSource, DataTable).Rows.Count)
     End Sub
 
+    ' A new predefined entry (MASINUE opened without the journal's parameters) takes the year the
+    ' journal windows share; the simulation opened alone shows only its designer's tab, which holds
+    ' no year, so the entry gets none: the tab's name is no year.
+    <Test()> Public Sub ElAsientoPredefinidoNoTomaComoEjercicioElNombreDeUnaPestana()
+        Pantallas.Responder(Sub() ShellSession.OpenProgram("CISIMUCONT"))
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() ShellSession.OpenProgram("MASINUE"))
+        Assert.AreEqual("El Ejercicio Contable '' no existe.", textos(0))
+        Dim asiento As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = "AsientoNuevo")
+        Assert.AreEqual(String.Empty, Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(asiento, "Grid").Columns("IDEjercicio").DefaultValue & String.Empty)
+    End Sub
+
 End Class

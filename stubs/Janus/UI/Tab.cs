@@ -30,7 +30,7 @@ namespace Janus.Windows.UI.Tab
         bool tabVisible = true;
         public UITabPage() { UseVisualStyleBackColor = false; }
         public UITabPage(string text) : this() { Text = text; }
-        public string Key { get { return key ?? Name; } set { key = value; } }
+        public string Key { get { return key ?? ""; } set { key = value; } }
         string key;
         /// <summary>Shows or hides the page's tab.</summary>
         public bool TabVisible { get { return tabVisible; } set { if (tabVisible == value) return; tabVisible = value; owner?.SyncPages(); } }
