@@ -1035,6 +1035,9 @@ Public Class FormBase
     Private Sub GotoRecord(ByVal action As DataProviderActions, ByVal colFilterCriteria As IFilter, ByVal goToData As DataTable, ByVal valueToFind As String)
         ' Navigation under a read-denied entity does nothing and raises no events.
         If (Restriction And EntityRestriction.DeniedRead) <> 0 Then Exit Sub
+        ' A move under a filter lands on the filter's first record, also where the screen names the
+        ' new-record action (MBOBRASEMOPE opens so on the user's operator); AddNew makes new records.
+        If action = DataProviderActions.NewRecord AndAlso colFilterCriteria IsNot Nothing Then action = DataProviderActions.GoFirst
 
         Dim args As New NavigatingEventArgs(action)
 

@@ -61,6 +61,26 @@
         End Try
     End Sub
 
+    ''' <summary>MBOBRASEMOPE opens on the user's own operator: its move under the operator's filter (named
+    ''' with the new-record action) lands on that operator's stored record, name and category, no blank one.</summary>
+    <Test()> Public Sub MisPartesSeAbrenEnElOperarioDelUsuario()
+        Dim o As New Operario
+        Dim dt As DataTable = o.SelOnPrimaryKey(IDOperario)
+        dt.Rows(0)("IDUsuario") = Cyrinex.Expertis.Engine.UI.ExpertisApp.Token.UserID
+        o.Update(dt)
+        Try
+            Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = DirectCast(Expertis.ScreenSupport.Pantallas.Abrir("MBOBRASEMOPE"), Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana)
+            Assert.AreEqual(IDOperario, form.CurrentRow("IDOperario"))
+            Assert.AreEqual("Encargado de obra", form.CurrentRow("DescOperario"))
+            Assert.AreEqual("OF1", form.CurrentRow("IDCategoria"))
+        Finally
+            dt = o.SelOnPrimaryKey(IDOperario)
+            dt.Rows(0)("IDUsuario") = DBNull.Value
+            o.Update(dt)
+            Expertis.ScreenSupport.ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>A day whose hours are set to zero loses its labour line; the other days keep theirs.</summary>
     <Test()> Public Sub UnDiaACeroBorraSuLinea()
         Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = AbrirSemana()
