@@ -1,4 +1,5 @@
 Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAsientoReparto
     Inherits Cyrinex.Expertis.Engine.UI.FormBase
 

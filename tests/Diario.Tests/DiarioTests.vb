@@ -86,6 +86,38 @@
         BorrarAsiento(CInt(nuevos(0)("NAsiento")))
     End Sub
 
+    ' The journal's "Asiento de Reparto" on the year DIA24: its dialog (frmAsientoReparto, built by its
+    ' designer, listing the period's units) takes the predefined purchase monthly from 2024-01-10 to
+    ' 2024-03-10, and the simulation shows its two lines on each of the three dates.
+    <Test()> Public Sub ElAsientoDeRepartoSimulaElPredefinidoEnCadaFecha()
+        Dim ht As New Hashtable
+        ht("Ejercicio") = Ejercicio
+        Dim form As FormBase = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("CIDIARIO", Nothing, ht, Nothing))
+        Dim textos As List(Of String) = Pantallas.Accion(form, "Asiento de Reparto",
+            Function(f, t)
+                If TypeOf f Is Cyrinex.Expertis.Application.ERP.DiarioContable.frmAsientoReparto Then
+                    ' A dialog left unbuilt, or a unit its list does not hold, is cancelled (Aceptar would
+                    ' stop on its message).
+                    Dim unidad As Object = Pantallas.Campo(Of Object)(f, "cboUnidad")
+                    If unidad Is Nothing Then Return DialogResult.Cancel
+                    unidad.Value = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumUnidadPerioricidadReparto.Mes)
+                    If Length(unidad.Value) = 0 Then Return DialogResult.Cancel
+                    Pantallas.Campo(Of Object)(f, "cboAsientoPredefinido").Value = "DIACOMP"
+                    Pantallas.Campo(Of Object)(f, "cbxFechaInicio").Value = #1/10/2024#
+                    Pantallas.Campo(Of Object)(f, "cbxFechaFin").Value = #3/10/2024#
+                    Pantallas.Campo(Of Object)(f, "nbxPeriodo").Value = 1
+                    Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(f, "cmbAceptar").PerformClick()
+                End If
+                Return DialogResult.OK
+            End Function)
+        Dim simulacion As Form = ShellSession.Shell.MdiChildren.LastOrDefault(Function(c) c.GetType().Name = "CISimulacionCont")
+        Assert.IsNotNull(simulacion, String.Join(" | ", textos))
+        Dim simulados As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+        CollectionAssert.AreEquivalent({#1/10/2024#, #2/10/2024#, #3/10/2024#}, simulados.AsEnumerable.Select(Function(r) CDate(r("FechaApunte"))).Distinct.ToArray)
+        Assert.AreEqual(6, simulados.Rows.Count)
+    End Sub
+
     ' The trial balance of the year: the bank takes the 1000 on the debit side, the sales the 1000 on
     ' the credit side, and group 5 adds up its accounts.
     <Test()> Public Sub LasSumasYSaldosSumanDebeYHaberPorCuentaYMayor()
