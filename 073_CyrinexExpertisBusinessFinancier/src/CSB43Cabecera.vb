@@ -352,7 +352,7 @@ Public Class CSB43Cabecera
         ' The date window runs from the value date minus NumDiasTolerancia days to the value
         ' date plus NumDiasTolerancia days. With a tolerance of 3, that covers three days on
         ' each side of the value date.
-        f.Add(New BetweenFilterItem("FechaApunte", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+        f.Add(New BetweenFilterItem("FechaApunte", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
         f.Add("ImpApunteA", FilterOperator.Equal, dblImporteConciliarA)
         ' Buscamos si ya existe el apunte contable.
         dtDiario = DiarioContable.Filter(f)
@@ -403,7 +403,7 @@ Public Class CSB43Cabecera
             f.Add("IDEjercicio", FilterOperator.Equal, data.Movimiento("IDEjercicioOperacion"))
             f.Add("IDCContable", FilterOperator.Equal, data.Movimiento("CContable"))
             f.Add("ConciliacionAutomatica", FilterOperator.Equal, 0)
-            f.Add(New BetweenFilterItem("FechaApunte", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            f.Add(New BetweenFilterItem("FechaApunte", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
             f.Add("ImpApunteA", FilterOperator.Equal, dblImporteConciliarA)
             ' Buscamos si ya existe el apunte contable.
             dtDiario = DiarioContable.Filter(f)
@@ -488,7 +488,7 @@ Public Class CSB43Cabecera
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", data.Movimiento("Importe")))
             fWhere.Add(New IsNullFilterItem("IDRemesa", True))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
-            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
 
             oDataEngine = New DataEngine()
             dtCobros = oDataEngine.Filter("vNegConciliacionCobro", fWhere)
@@ -610,7 +610,7 @@ Public Class CSB43Cabecera
 
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", data.Movimiento("Importe")))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
-            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
             oDataEngine = New DataEngine()
 
             dtPagos = oDataEngine.Filter("vNegConciliacionPago", fWhere)
@@ -719,7 +719,7 @@ Public Class CSB43Cabecera
 
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", -1 * data.Movimiento("Importe")))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
-            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
             oDataEngine = New DataEngine()
 
             dtPagos = oDataEngine.Filter("vNegConciliacionPago", fWhere)
@@ -830,7 +830,7 @@ Public Class CSB43Cabecera
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", -1 * data.Movimiento("Importe")))
             fWhere.Add(New IsNullFilterItem("IDRemesa", True))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
-            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            fWhere.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
             oDataEngine = New DataEngine()
 
             dtCobros = oDataEngine.Filter("vNegConciliacionCobro", fWhere)
@@ -932,7 +932,7 @@ Public Class CSB43Cabecera
             fFiltro.Add(New IsNullFilterItem("IDRemesa", False))
             fFiltro.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
-            fFiltro.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            fFiltro.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
             ' When remittances are booked as negotiation, only rows with IDTipoNegociacion 0
             ' are considered.
             If fParametros.TipoAsientoRemesa = enumTipoAsientoRemesa.Negociacion Then
@@ -1001,7 +1001,7 @@ Public Class CSB43Cabecera
 
             fCobros.Add(New NumberFilterItem("ImpVencimientoA", data.Movimiento("Importe")))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
-            fCobros.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.Numeric))
+            fCobros.Add(New BetweenFilterItem("FechaVencimiento", DateAdd(DateInterval.Day, -data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), DateAdd(DateInterval.Day, data.NumDiasTolerancia, CDate(data.Movimiento("FechaValor"))), FilterType.DateTime))
 
             dtCobros = New Negocio.Cobro().Filter(fCobros)
 

@@ -50,7 +50,7 @@ INSERT INTO tbcsb43cabecera (idcsb43, idbancopropio, idbanco, idoficina, cuenta,
 VALUES (230001, 'DIABAN', '2300', '0001', '0000000001', '00', '2024-01-01', '2024-01-31', 'extracto_diario.txt', '572000001')
 ON CONFLICT DO NOTHING;
 INSERT INTO tbcsb43movimientos (idmovimiento, idcsb43, linea, fechaoperacion, fechavalor, conceptocomun, dh, importe,
-                                descripcion, idejerciciooperacion, idejerciciovalor, procesado, idapunte, idapuntesdudosos)
-VALUES (230001, 230001, 1, '2024-01-15', '2024-01-15', '02', 'H', 1000, 'Cobro venta al contado', 'DIA24', 'DIA24', true, 230001, NULL),
-       (230002, 230001, 2, '2024-01-20', '2024-01-20', '12', 'D', 250, 'Cargo pendiente', 'DIA24', 'DIA24', false, NULL, '230002')
+                                descripcion, idejerciciooperacion, idejerciciovalor, procesado, idapunte, idapuntesdudosos, codigosaldo)
+VALUES (230001, 230001, 1, '2024-01-15', '2024-01-15', '02', 'H', 1000, 'Cobro venta al contado', 'DIA24', 'DIA24', true, 230001, NULL, 2),
+       (230002, 230001, 2, '2024-01-20', '2024-01-20', '12', 'D', 250, 'Cargo pendiente', 'DIA24', 'DIA24', false, NULL, '230002', 1)
 ON CONFLICT DO NOTHING;
