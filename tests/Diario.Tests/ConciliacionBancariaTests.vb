@@ -42,4 +42,31 @@
         CollectionAssert.AreEquivalent({"230001", "230002"}, Pantallas.Columna(dudosos, "IDApunte"))
     End Sub
 
+    ' The automatic reconciliation of the ticked pending charge (230002, 250 on 2024-01-20) runs its
+    ' matchers to the end: the journal's lines, then the pending collections and payments of the
+    ' movement's debit/credit code in the days around its value date.
+    <Test()> Public Sub LaConciliacionAutomaticaTrataElCargoMarcado()
+        Dim ht As New Hashtable
+        ht("IDBanco") = "2300"
+        ht("IDOficina") = "0001"
+        ht("DigitoControl") = "00"
+        ht("Cuenta") = "0000000001"
+        ht("IDCSB43") = 230001
+        Dim form As FormBase = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOCONBAN", Nothing, ht, Nothing))
+        Dim movimientos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridMovimientos")
+        Dim bo As New CSB43Movimientos
+        Try
+            movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", "230002")
+            movimientos.CheckRecord(movimientos.Row)
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Conciliación Automática", Function(f, t) DialogResult.OK)
+            CollectionAssert.AreEqual({"Proceso Completado."}, textos)
+        Finally
+            Dim dt As DataTable = bo.SelOnPrimaryKey(230002)
+            dt.Rows(0)("Procesado") = False
+            dt.Rows(0)("IDApuntesDudosos") = "230002"
+            bo.Update(dt)
+        End Try
+    End Sub
+
 End Class
