@@ -83,6 +83,40 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' "Asignar Lotes a OF" on OF045-0001's boards: its dialog offers the lot L045B of the default
+    ''' warehouse (8 boards); ticked and accepted, the lot is given to the order's component and its 8
+    ''' boards go to the order's warehouse A4ALM.
+    ''' </summary>
+    <Test()> Public Sub CIOrdenEstructuraLotesAsignaElLoteElegidoALaOrden()
+        Dim enA4ALM As DataTable = New ArticuloAlmacen().SelOnPrimaryKey("P045-TABLERO", "A4ALM")
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CIOFESTLOT"), Cyrinex.Expertis.Engine.UI.CIMnto)
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Pantallas.Marcar(form, "Lote", "L045")
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Asignar Lotes a OF",
+                Function(f As System.Windows.Forms.Form, texto As String)
+                    If TypeOf f Is Cyrinex.Expertis.Engine.UI.FormBase Then
+                        Dim lotes As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(f, "Grid")
+                        lotes.CheckRecord(Pantallas.Fila(lotes, "Lote", "L045B"))
+                    End If
+                    Return System.Windows.Forms.DialogResult.OK
+                End Function)
+            CollectionAssert.Contains(textos, "Proceso finalizado.", String.Join(" | ", textos))
+            Dim asignado As DataRow() = New OrdenEstructuraLote().Filter(New NumberFilterItem("IDOrdenEstructura", 990451)).Select("Lote = 'L045B'")
+            Assert.AreEqual(1, asignado.Length)
+            Assert.AreEqual(8, CDbl(asignado(0)("Cantidad")), 0.0001)
+            Dim ahora As DataTable = New ArticuloAlmacen().SelOnPrimaryKey("P045-TABLERO", "A4ALM")
+            Assert.AreEqual(CDbl(enA4ALM.Rows(0)("StockFisico")) + 8, CDbl(ahora.Rows(0)("StockFisico")), 0.0001)
+            ahora.Rows(0)("StockFisico") = enA4ALM.Rows(0)("StockFisico")
+            Using TestSession.EnterCall()
+                BusinessHelper.UpdateTable(ahora)
+            End Using
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub CICosteRealOFMuestraLasOrdenesTerminadas()
         CollectionAssert.DoesNotContain(Consulta("CICOSTEREALOF", "NOrden"), "OF045-0001", "only finished orders have a real cost")
     End Sub

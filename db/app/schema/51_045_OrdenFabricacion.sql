@@ -166,17 +166,21 @@ SELECT g."IDOrdenOrigen", g."IDOrden", o."NOrden", o."IDArticulo", a."DescArticu
 
 -- The lots given to the orders' components (CIOrdenEstructuraLotes), with what its "Devolver Lotes"
 -- moves back (081 OrdenEstructuraLote.GenerarTransferencia): the lot's article, where it is and what
--- of it is still there (QAsignada), the order's warehouse (IDAlmacenOF) and its initial lot.
+-- of it is still there (QAsignada), the order's warehouse (IDAlmacenOF) and its initial lot, and
+-- what its "Asignar Lotes a OF" hands to frmAsignarLotes: the line's needed quantity (QNecesaria)
+-- and the component's stock in the line's warehouse (StockFisico).
 CREATE OR REPLACE VIEW "VCIOrdenEstructuraLotes" AS
 SELECT l."IDOrdenEstructuraLote", e."IDOrdenEstructura", e."IDOrden", o."NOrden", e."IDComponente" AS "IDArticulo", e."IDComponente",
        a."DescArticulo" AS "DescComponente", e."Secuencia", l."Lote", l."Ubicacion" AS "UbicacionOperacion",
        l."Cantidad", l."CantidadConsumida" AS "CantidadConsumidaLote", e."IDAlmacen",
        e."IDAlmacen" AS "IDAlmacenOF", l."Ubicacion", l."LoteInicial",
-       coalesce(l."Cantidad", 0) - coalesce(l."CantidadConsumida", 0) AS "QAsignada"
+       coalesce(l."Cantidad", 0) - coalesce(l."CantidadConsumida", 0) AS "QAsignada",
+       e."QNecesaria", coalesce(aa."StockFisico", 0) AS "StockFisico"
   FROM "tbOrdenEstructura" e
   JOIN "tbOrdenFabricacion" o ON o."IDOrden" = e."IDOrden"
   JOIN "tbOrdenEstructuraLote" l ON l."IDOrdenEstructura" = e."IDOrdenEstructura"
-  LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = e."IDComponente";
+  LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = e."IDComponente"
+  LEFT JOIN "tbArticuloAlmacen" aa ON aa."IDArticulo" = e."IDComponente" AND aa."IDAlmacen" = e."IDAlmacen";
 
 -- The changes of an order's operations (MntoModificaOf) and materials (MntoModificaMat): the order,
 -- the reports of each of its operations, and the stock movements of a component whose document is
