@@ -397,7 +397,7 @@ namespace Janus.Windows.GridEX
             else if (c.ColumnType == ColumnType.CheckBox || c.EditType == EditType.CheckBox) dc = new DataGridViewCheckBoxColumn { ThreeState = c.CheckBoxTriState, FalseValue = c.CheckBoxFalseValue, TrueValue = c.CheckBoxTrueValue };
             else if (c.ColumnType == ColumnType.Image) dc = new DataGridViewImageColumn();
             else if (c.ColumnType == ColumnType.Button || c.ButtonStyle == ButtonStyle.ButtonCell) dc = new DataGridViewButtonColumn { Text = c.ButtonText, UseColumnTextForButtonValue = c.ButtonText != null && !bound };
-            else if ((c.EditType == EditType.Combo || c.EditType == EditType.DropDown || c.EditType == EditType.DropDownList || c.EditType == EditType.MultiColumnCombo
+            else if ((c.EditType == EditType.Combo || c.EditType == EditType.DropDownList || c.EditType == EditType.MultiColumnCombo
                      || c.EditType == EditType.MultiColumnDropDown || c.EditType == EditType.ValueList) && (c.HasValueList || c.DropDown != null))
             {
                 var cc = new DataGridViewComboBoxColumn { DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, FlatStyle = FlatStyle.Flat };
