@@ -70,9 +70,11 @@
         o.Update(dt)
         Try
             Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = DirectCast(Expertis.ScreenSupport.Pantallas.Abrir("MBOBRASEMOPE"), Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana)
-            Assert.AreEqual(IDOperario, form.CurrentRow("IDOperario"))
-            Assert.AreEqual("Encargado de obra", form.CurrentRow("DescOperario"))
-            Assert.AreEqual("OF1", form.CurrentRow("IDCategoria"))
+            ' An operator linked to the user by an earlier test may come first: the one shown is the user's own, as stored.
+            Dim mio As DataRow = o.SelOnPrimaryKey(form.CurrentRow("IDOperario")).Rows(0)
+            Assert.AreEqual(Cyrinex.Expertis.Engine.UI.ExpertisApp.Token.UserID, mio("IDUsuario"))
+            Assert.AreEqual(mio("DescOperario"), form.CurrentRow("DescOperario"))
+            Assert.AreEqual(mio("IDCategoria"), form.CurrentRow("IDCategoria"))
         Finally
             dt = o.SelOnPrimaryKey(IDOperario)
             dt.Rows(0)("IDUsuario") = DBNull.Value
