@@ -710,17 +710,20 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
         /// SQL Server converts the empty string to the column's type, an int or float column taking
         /// it as 0, where PostgreSQL refuses '' as a number.
         /// </summary>
+        private static readonly HashSet<string> s_comparisons = new HashSet<string> { "=", "<>", "!=", "<", ">", "<=", ">=" };
+
         private static List<Token> RewriteEmptyStrings(List<Token> tokens)
         {
             for (int i = 0; i < tokens.Count; i++)
             {
                 if (tokens[i].Kind != TokenKind.String || tokens[i].Text != "''") continue;
                 int op = PreviousSignificant(tokens, i);
-                if (op < 0 || tokens[op].Kind != TokenKind.Symbol || Array.IndexOf(new[] { "=", "<>", "!=", "<", ">", "<=", ">=" }, tokens[op].Text) < 0) continue;
+                if (op < 0 || tokens[op].Kind != TokenKind.Symbol || !s_comparisons.Contains(tokens[op].Text)) continue;
                 int start = PreviousSignificant(tokens, op);
                 if (start < 0 || (tokens[start].Kind != TokenKind.Word && tokens[start].Kind != TokenKind.Quoted) || tokens[start].IsWord("end") || tokens[start].IsWord("null")) continue;
+                int end = start;
                 while (start >= 2 && tokens[start - 1].IsSymbol(".") && (tokens[start - 2].Kind == TokenKind.Word || tokens[start - 2].Kind == TokenKind.Quoted)) start -= 2;
-                tokens[i] = new Token(TokenKind.Word, "standin.empty_as(" + Join(tokens.GetRange(start, PreviousSignificant(tokens, op) - start + 1)) + ")");
+                tokens[i] = new Token(TokenKind.Word, "standin.empty_as(" + Join(tokens.GetRange(start, end - start + 1)) + ")");
             }
             return tokens;
         }
