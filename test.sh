@@ -9,7 +9,14 @@ dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
 # line adds up the assemblies' own closing lines.
 # An assembly that runs past 15 minutes (a window left waiting) is stopped: its log so far is printed
 # and it counts as failed.
-run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 900 mono bin/TestRunner.exe "$1"; else timeout -k 30 900 mono bin/TestRunner.exe "$1"; fi; }
+# The tests put certificates in the user's stores and take them out again, and the screens keep the
+# user's layouts, panel sizes and last records, and Mono's file dialog its last folder, in the user's
+# folder: they run with a HOME of their own, made for the run, so that what the user's folder holds
+# (a store folder "MY" an older build left beside "My", into which Mono under MONO_IOMAP=all writes
+# while it lists "My"; a last folder since removed, on which the file dialog waits) neither hides
+# their certificates nor holds their screens, and is not changed by them.
+home=$(mktemp -d); trap 'rm -rf "$home"' EXIT
+run() { if command -v xvfb-run >/dev/null; then HOME="$home" xvfb-run -a timeout -k 30 900 mono bin/TestRunner.exe "$1"; else HOME="$home" timeout -k 30 900 mono bin/TestRunner.exe "$1"; fi; }
 passed=0; failed=0
 for t in bin/*.Tests.dll; do
   log=$(mktemp)
