@@ -705,13 +705,13 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
             return tokens;
         }
 
+        private static readonly HashSet<string> s_comparisons = new HashSet<string> { "=", "<>", "!=", "<", ">", "<=", ">=" };
+
         /// <summary>
         /// A column compared with '' (col = '', col &lt;&gt; N'', ...) -> col = standin.empty_as(col):
         /// SQL Server converts the empty string to the column's type, an int or float column taking
         /// it as 0, where PostgreSQL refuses '' as a number.
         /// </summary>
-        private static readonly HashSet<string> s_comparisons = new HashSet<string> { "=", "<>", "!=", "<", ">", "<=", ">=" };
-
         private static List<Token> RewriteEmptyStrings(List<Token> tokens)
         {
             for (int i = 0; i < tokens.Count; i++)
