@@ -15,8 +15,8 @@ dotnet build Expertis.sln -v:q -nologo -clp:ErrorsOnly
 # (a store folder "MY" an older build left beside "My", into which Mono under MONO_IOMAP=all writes
 # while it lists "My"; a last folder since removed, on which the file dialog waits) neither hides
 # their certificates nor holds their screens, and is not changed by them.
-home=$(mktemp -d); trap 'rm -rf "$home"' EXIT
-run() { if command -v xvfb-run >/dev/null; then HOME="$home" xvfb-run -a timeout -k 30 900 mono bin/TestRunner.exe "$1"; else HOME="$home" timeout -k 30 900 mono bin/TestRunner.exe "$1"; fi; }
+home=$(mktemp -d); trap 'rm -rf "$home"' EXIT; export HOME="$home"
+run() { if command -v xvfb-run >/dev/null; then xvfb-run -a timeout -k 30 900 mono bin/TestRunner.exe "$1"; else timeout -k 30 900 mono bin/TestRunner.exe "$1"; fi; }
 passed=0; failed=0
 for t in bin/*.Tests.dll; do
   log=$(mktemp)
