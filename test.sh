@@ -22,8 +22,13 @@ for t in bin/*.Tests.dll; do
   log=$(mktemp)
   run "$t" > "$log" 2>&1 || true
   # Mono's System.Drawing (libgdiplus) now and then frees a font twice from the finalizer thread; Mono
-  # then stops in its crash report until the timeout. Such a run is printed and the assembly run again.
-  if grep -q "^Got a SIG" "$log"; then cat "$log"; echo "$t: Mono crashed in native code, run again" >&2; run "$t" > "$log" 2>&1 || true; fi
+  # then stops in its crash report until the timeout. And now and then the X display that xvfb-run
+  # started for the assembly can't be opened by its first window (WinForms' X driver then fails in its
+  # type initializer, and every test of the assembly with it). Such a run is printed and the assembly
+  # run again, on a display of its own.
+  if grep -q "^Got a SIG\|type initializer for 'System.Windows.Forms.WindowsFormsSynchronizationContext'" "$log"; then
+    cat "$log"; echo "$t: Mono crashed in native code or found no display, run again" >&2; run "$t" > "$log" 2>&1 || true
+  fi
   cat "$log"
   read -r p f < <(sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1 \2/p' "$log" | tail -1) || true
   rm -f "$log"
