@@ -133,6 +133,17 @@ Public NotInheritable Class Ayudas
         Return DirectCast(documento.Database.Tables(0).DataSource, DataSet).Tables(0)
     End Function
 
+    ''' <summary>
+    ''' Prints the report of this alias from the screen's print command, as a user picks it there,
+    ''' answering the dialogs it opens (OK unless <paramref name="respuesta"/> says otherwise); the texts they showed.
+    ''' </summary>
+    Public Shared Function Imprimir(ByVal form As Form, ByVal [alias] As String, Optional ByVal respuesta As Func(Of String, DialogResult) = Nothing) As List(Of String)
+        Dim print As Janus.Windows.UI.CommandBars.UICommand = DirectCast(form.GetType().GetProperty("Print", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(form, Nothing), Janus.Windows.UI.CommandBars.UICommand)
+        Dim cmd As Janus.Windows.UI.CommandBars.UICommand = print.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().FirstOrDefault(Function(c) TypeOf c.Tag Is ReportInfo AndAlso String.Equals(DirectCast(c.Tag, ReportInfo).Alias, [alias], StringComparison.OrdinalIgnoreCase))
+        Assert.IsNotNull(cmd, [alias] & " is not listed by the print command")
+        Return Responder(Sub() cmd.PerformClick(), If(respuesta, Function(texto As String) DialogResult.OK))
+    End Function
+
     ''' <summary>Closes the programs open in the Shell, dropping what a failed step left unsaved.</summary>
     Public Shared Sub Cerrar()
         Responder(Sub() ShellSession.CloseForms(),
