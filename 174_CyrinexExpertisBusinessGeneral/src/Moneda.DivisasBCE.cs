@@ -15,10 +15,11 @@ namespace Cyrinex.Expertis.Business.General
     /// </summary>
     public partial class Moneda
     {
-        /// <summary>The ECB's daily reference rates: one euro in each currency.</summary>
-        public const string UrlDivisasBCE = "https://www.ecb.europa.eu/stats/eurofxref/eurofxref-daily.xml";
-
-        /// <summary>Reads the ECB's daily rates file and puts its rates into the currencies (ActualizarDivisasBCE).</summary>
+        /// <summary>
+        /// Reads the ECB's daily rates file (one euro in each currency) from the address of the
+        /// parameter URLDIVBCE (seeded with the ECB's; a path or a file: address reads a copy) and
+        /// puts its rates into the currencies (ActualizarDivisasBCE).
+        /// </summary>
         [Task]
         public static void ImportarFicheroDivisasBCE(object data, ServiceProvider services)
         {
@@ -26,7 +27,7 @@ namespace Cyrinex.Expertis.Business.General
             using (var client = new System.Net.WebClient())
             {
                 client.Encoding = System.Text.Encoding.UTF8;
-                xml = client.DownloadString(UrlDivisasBCE);
+                xml = client.DownloadString(new Parametro().UrlDivisasBCE());
             }
             ProcessServer.ExecuteTask<string>(ActualizarDivisasBCE, xml, services);
         }

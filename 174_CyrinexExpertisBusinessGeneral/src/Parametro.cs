@@ -159,6 +159,7 @@ namespace Cyrinex.Expertis.Business.General
         public string MonedaPred() { return Texto("MONPRED"); }
         public string MonedaPredeterminada() { return Texto("MONPRED"); }
         public string MonedaInternaA() { return Texto("MONINTA"); }
+        public string UrlDivisasBCE() { return Texto("URLDIVBCE"); }
         public string MonedaInternaB() { return Texto("MONINTB"); }
         public double CajaInicial() { return Numero("CAJAINIC"); }
         public bool CajaActiva() { return Logico("CAJAACTIVA"); }

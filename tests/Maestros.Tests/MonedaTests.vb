@@ -88,18 +88,24 @@
         "<Cube><Cube time=""2025-03-14""><Cube currency=""USD"" rate=""1.25""/><Cube currency=""JPY"" rate=""160.5""/>" &
         "<Cube currency=""GBP"" rate=""0.8""/></Cube></Cube></gesmes:Envelope>"
 
-    ' One euro is 1.25 dollars and 0.8 pounds: each currency takes its value in A (EUR) and B (USD),
-    ' dated with the file; the same rates go to its history, from which the rates of that date are
-    ' read back.
-    <Test()> Public Sub LasDivisasDelBCEDanElCambioDeCadaMonedaEnAYB()
+    ' "Importar Divisas BCE" reads the rates file at the address of the parameter URLDIVBCE, here a
+    ' copy on this machine. One euro is 1.25 dollars and 0.8 pounds: each currency takes its value in
+    ' A (EUR) and B (USD), dated with the file; the same rates go to its history, from which the rates
+    ' of that date are read back.
+    <Test()> Public Sub ImportarDivisasBCEDaElCambioDeCadaMonedaEnAYB()
         Dim monedas As New Cyrinex.Expertis.Business.General.Moneda
         Dim historico As New Cyrinex.Expertis.Business.General.HistoricoMoneda
         Dim antes As DataTable = monedas.Filter(New Filter)
         Dim fecha As New Date(2025, 3, 14)
+        Dim fichero As String = IO.Path.GetTempFileName()
+        Dim direccion As Object = New Cyrinex.Expertis.Business.General.Parametro().SelOnPrimaryKey("URLDIVBCE").Rows(0)("Valor")
+        IO.File.WriteAllText(fichero, RatesBCE)
         Parametro("MONINTA", "EUR")
         Parametro("MONINTB", "USD")
+        Parametro("URLDIVBCE", fichero)
         Try
-            ExpertisApp.ExecuteTask(Of String)(AddressOf Cyrinex.Expertis.Business.General.Moneda.ActualizarDivisasBCE, RatesBCE)
+            Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MMONEDA"), GridMnto)
+            Assert.IsEmpty(Ayudas.Accion(form, "Importar Divisas BCE", Function(texto As String) DialogResult.OK))
 
             Dim eur As DataRow = monedas.SelOnPrimaryKey("EUR").Rows(0)
             Dim usd As DataRow = monedas.SelOnPrimaryKey("USD").Rows(0)
@@ -130,6 +136,9 @@
             monedas.Update(actual)
             Dim cambios As DataTable = historico.Filter(New DateFilterItem("Fecha", fecha))
             If cambios.Rows.Count > 0 Then historico.Delete(cambios)
+            Parametro("URLDIVBCE", CStr(direccion))
+            IO.File.Delete(fichero)
+            Pantallas.Cerrar()
         End Try
     End Sub
 
