@@ -171,7 +171,7 @@ Partial Public Class MntoAlbaranVenta
         Select Case e.Alias
             Case "ALBSERVAL"
                 ' This report is only available for service-type delivery notes.
-                e.Cancel = AdvTipoAlbaran.Value <> MUdtTipoAlbaran.Servicio
+                e.Cancel = AdvTipoAlbaran.Value & String.Empty <> MUdtTipoAlbaran.Servicio
         End Select
     End Sub
 

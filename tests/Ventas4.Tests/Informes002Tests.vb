@@ -1,0 +1,84 @@
+' 002 AlbaranVenta: the reports of issue 46 printed from the Shell as a user prints them: MALB's print
+' command lists the valued note of services and the quality certificate (each refused where its
+' handler says), and NOTATRANSP's "Imprimir Nota" binds the notes it groups, or those of every company.
+<TestFixture()> Public Class Informes002Tests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Ayudas.Cerrar()
+    End Sub
+
+    Private Shared Function Visores() As Integer
+        Return ShellSession.Shell.MdiChildren.Count(Function(f) f.GetType().Name = "ReportViewer")
+    End Function
+
+    Private Shared Function Documento() As Object
+        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
+        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+    End Function
+
+    Private Shared Function Albaran() As SimpleMnto
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MALB"), SimpleMnto)
+        Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {990021}))
+        Return form
+    End Function
+
+    ''' <summary>The valued note of services prints a note of the services' type (TALBSERV) only.</summary>
+    <Test()> Public Sub ElAlbaranDeServiciosValoradoSoloSeImprimeEnUnAlbaranDeServicios()
+        Dim form As SimpleMnto = Albaran()
+        Dim antes As Integer = Visores()
+        Ayudas.Imprimir(form, "ALBSERVAL")
+        Assert.AreEqual(antes, Visores())
+        Ayudas.Valor(form, "AdvTipoAlbaran", "V002S")
+        Ayudas.Imprimir(form, "ALBSERVAL")
+        StringAssert.Contains("990021", CStr(Documento().RecordSelectionFormula))
+    End Sub
+
+    ''' <summary>The certificate of a customer without one is refused with its message; with it ticked, it prints the note.</summary>
+    <Test()> Public Sub ElCertificadoDeCalidadPideQueElClienteLoTenga()
+        Dim form As SimpleMnto = Albaran()
+        CollectionAssert.AreEqual({"El cliente no tiene certificado de calidad"}, Ayudas.Imprimir(form, "VRPTCERTIFICADOCALIDAD"))
+        CallByName(form.Controls.Find("ChkCertificadoCalidad", True)(0), "Checked", CallType.Let, True)
+        Ayudas.Imprimir(form, "VRPTCERTIFICADOCALIDAD")
+        StringAssert.Contains("990021", CStr(Documento().RecordSelectionFormula))
+    End Sub
+
+    Private Shared Sub Sql(ByVal texto As String)
+        Using TestSession.EnterCall()
+            AdminData.Execute(texto, ExecuteCommand.ExecuteNonQuery, False)
+        End Using
+    End Sub
+
+    ''' <summary>"Imprimir Nota" of the two notes of one carrier's note: one line, their boxes summed and their range; of every company, each note ticked with a note.</summary>
+    <Test()> Public Sub ImprimirNotaAgrupaLosAlbaranesDeUnaNota()
+        Sql("UPDATE tbAlbaranVentaCabecera SET IDDireccion = 990027, IDFormaEnvio = 'PRO', NotaTransportista = 'NT46', NBultos = IDAlbaran - 990018 WHERE IDAlbaran IN (990021, 990022)")
+        Try
+            Dim form As CIMnto = DirectCast(Ayudas.Abrir("NOTATRANSP"), CIMnto)
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaNota").Value = Nothing
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaDAA").Value = Nothing
+            ' The notes with a carrier's note as well ("Todos", as the DAA's box shows).
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEntregados").Value = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbTieneDAA").Value
+            Ayudas.SinMensajes(Sub() form.Execute())
+            Ayudas.Marcar(form, "IDAlbaran", "990021")
+            Ayudas.Marcar(form, "IDAlbaran", "990022")
+            Ayudas.Accion(form, "Imprimir Nota", Function(t) DialogResult.OK)
+            Dim nota As DataTable = Ayudas.Informe()
+            Assert.AreEqual(1, nota.Rows.Count)
+            Assert.AreEqual({7.0, 990021.0, 990022.0}, {CDbl(nota.Rows(0)("totcajas")), CDbl(nota.Rows(0)("IDAlbaranDesde")), CDbl(nota.Rows(0)("IDAlbaranHasta"))})
+
+            CallByName(form.Controls.Find("ChkMultiEmpresa", True)(0), "Checked", CallType.Let, True)
+            Ayudas.Accion(form, "Imprimir Nota", Function(t) DialogResult.OK)
+            CollectionAssert.AreEquivalent({"990021", "990022"}, (From r As DataRow In Ayudas.Informe().Rows Select CStr(r("IDAlbaran"))).ToList())
+        Finally
+            Sql("UPDATE tbAlbaranVentaCabecera SET IDDireccion = NULL, IDFormaEnvio = NULL, NotaTransportista = NULL, NBultos = NULL WHERE IDAlbaran IN (990021, 990022)")
+        End Try
+    End Sub
+
+End Class
