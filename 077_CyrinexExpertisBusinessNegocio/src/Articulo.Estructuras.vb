@@ -18,6 +18,10 @@ Partial Public Class Articulo
         dt.Columns.Add("CantidadAcumulada", GetType(Double))
         dt.Columns.Add("Nivel", GetType(Integer))
         dt.Columns.Add("Orden", GetType(Integer))
+        ' The line's production unit, quantity and factor, where its table keeps them (RSTRM prints them).
+        dt.Columns.Add("IDUdMedidaProduccion", GetType(String))
+        dt.Columns.Add("CantidadProduccion", GetType(Double))
+        dt.Columns.Add("Factor", GetType(Double))
         If Length(data.ArticuloPadre) = 0 Then Return dt
 
         Dim camino As New List(Of String)
@@ -48,6 +52,9 @@ Partial Public Class Articulo
             dr("CantidadAcumulada") = Factor * cantidad
             dr("Nivel") = Nivel
             dr("Orden") = dt.Rows.Count + 1
+            For Each c As String In New String() {"IDUdMedidaProduccion", "CantidadProduccion", "Factor"}
+                If lineas.Columns.Contains(c) Then dr(c) = linea(c)
+            Next
             dt.Rows.Add(dr)
             If Not camino.Contains(componente) Then
                 camino.Add(componente)
