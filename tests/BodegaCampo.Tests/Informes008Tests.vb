@@ -1,0 +1,18 @@
+' 008 BdgCuadernoCampoEstatal: the holding's logbook report (CUADEXPL) printed from its print command:
+' the logbook's own and each of its subreports' rows are the current logbook's (issue 46).
+Partial Public Class CuadernoCampoTests
+
+    <Test()> Public Sub InformeCuadernoDeExplotacionFiltradoPorElCuaderno()
+        Dim form As SimpleMnto = AbrirCuaderno()
+        Try
+            Ayudas.Imprimir(form, "CUADEXPL")
+            Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
+            Dim documento As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+            StringAssert.Contains(CuadernoAbierto.ToString(), CStr(documento.RecordSelectionFormula).ToLower())
+            StringAssert.Contains(CuadernoAbierto.ToString(), CStr(documento.Subreports("RptRegistroDeFertilizacion.rpt").RecordSelectionFormula).ToLower())
+        Finally
+            Ayudas.Cerrar()
+        End Try
+    End Sub
+
+End Class
