@@ -1,0 +1,64 @@
+' 041 MntoMaestro: the reports its screens print from their print command, on the seeded work order
+' OT000410 (410001): the order's sheet, the ticked orders' sheets and the period's expenses.
+<TestFixture()> Public Class Informes041Tests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    ''' <summary>The report document the viewer shows (its selection and formulas).</summary>
+    Private Shared Function Documento() As Object
+        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
+        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+    End Function
+
+    ''' <summary>The order's sheet: the order selected, its currency's formula in the sheet and its subreports.</summary>
+    <Test()> Public Sub OrdenDeTrabajoImprimeSuHojaEnSuMoneda()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MNTOOT"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {410001})
+            Assert.IsEmpty(Ayudas.Imprimir(form, "LSTMNTOOT"))
+            Dim d As Object = Documento()
+            Assert.AreEqual("({LSTMNTOOT.IDOT} =  410001)", d.RecordSelectionFormula)
+            Assert.AreEqual("'True'", d.DataDefinition.FormulaFields("MonedaOT").Text)
+            Assert.AreEqual("'True'", d.Subreports("Gastos").DataDefinition.FormulaFields("MonedaOT").Text)
+        Finally
+            Ayudas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>The orders' printing query prints the sheets of the ticked orders, after its options.</summary>
+    <Test()> Public Sub ImpresionDeOTsImprimeLasMarcadas()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIOTIMPRESION"), CIMnto)
+        Try
+            form.Execute()
+            Ayudas.Marcar(form, "NROT", "OT000410")
+            CollectionAssert.AreEqual(New String() {"Opciones del informe"}, Ayudas.Imprimir(form, "LSTMNTOOT"))
+            Assert.AreEqual("({LSTMNTOOT.IDOT} in [ 410001])", Documento().RecordSelectionFormula)
+        Finally
+            Ayudas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>The period's expenses (per order, per asset): the rows the query shows, between its control dates.</summary>
+    <TestCase("CIOTGASTOSPER", "GOT", 3)>
+    <TestCase("CIACTIVOHORA", "GastosAct", 1)>
+    Public Sub GastosDelPeriodoImprimenLasFilasEntreSusFechas(ByVal programa As String, ByVal [alias] As String, ByVal filas As Integer)
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir(programa), CIMnto)
+        Try
+            Ayudas.Valor(form, "ClbFechaControl", New Date(2000, 1, 1))
+            Ayudas.Valor(form, "ClbFechaControlHasta", New Date(2030, 1, 1))
+            form.Execute()
+            Assert.IsEmpty(Ayudas.Imprimir(form, [alias]))
+            Assert.AreEqual(filas, Ayudas.Informe().Rows.Count)
+            Assert.AreEqual(CStr(New Date(2000, 1, 1)).Quoted(), Documento().DataDefinition.FormulaFields("FechaDesde").Text)
+        Finally
+            Ayudas.Cerrar()
+        End Try
+    End Sub
+
+End Class
