@@ -435,9 +435,18 @@ namespace Cyrinex.Expertis.Stubs.SqlServerOnPostgres
                 {
                     tokens[i] = new Token(TokenKind.Word, "count");
                 }
-                else if (token.IsWord("isnull"))
+                else if (token.IsWord("isnull") || token.IsWord("coalesce"))
                 {
                     tokens[i] = new Token(TokenKind.Word, "COALESCE");
+                    // ISNULL(Flag, 0) = 0: a bit column is boolean here, so the 0 or 1 it falls back
+                    // to when compared is written untyped, as the column's own value.
+                    List<int> commas = new List<int>();
+                    int close = FindClose(tokens, open, commas);
+                    int last = commas.Count > 0 ? NextSignificant(tokens, commas[commas.Count - 1]) : -1;
+                    int after = close > 0 ? NextSignificant(tokens, close) : -1;
+                    if (last > 0 && NextSignificant(tokens, last) == close && tokens[last].Kind == TokenKind.Number &&
+                        (tokens[last].Text == "0" || tokens[last].Text == "1") && after > 0 && s_comparisons.Contains(tokens[after].Text))
+                        tokens[last] = new Token(TokenKind.String, "'" + tokens[last].Text + "'");
                 }
                 else if (token.IsWord("scope_identity") || token.IsWord("ident_current"))
                 {
