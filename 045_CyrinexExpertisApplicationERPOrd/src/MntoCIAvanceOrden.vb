@@ -79,15 +79,17 @@ Public Class MntoCIAvanceOrden
         Select Case e.Alias
             Case "LAOF"
                 ' Same conditions as AplicarFiltros, so the report matches the grid; change both
-                ' together. Only the "LAOF" report gets these filters, other aliases get none.
-                e.Filter.Add("IDOrden", FilterOperator.GreaterThanOrEqual, Me.AdvOrdenDesde.Value)
-                e.Filter.Add("IDOrden", FilterOperator.LessThanOrEqual, Me.AdvOrdenHasta.Value)
-                e.Filter.Add("IdArticulo", FilterOperator.Equal, Me.AdvArticulo.Value, FilterType.String)
-                e.Filter.Add("IdCentro", FilterOperator.Equal, Me.AdvCentro.Value, FilterType.String)
+                ' together. Only the "LAOF" report gets these filters, other aliases get none. As in the
+                ' query, a criterion left empty does not restrict it.
+                Dim f As New CIMntoFilter(e.Filter)
+                f.Add("IDOrden", FilterOperator.GreaterThanOrEqual, Me.AdvOrdenDesde.Value)
+                f.Add("IDOrden", FilterOperator.LessThanOrEqual, Me.AdvOrdenHasta.Value)
+                f.Add("IdArticulo", FilterOperator.Equal, Me.AdvArticulo.Value, FilterType.String)
+                f.Add("IdCentro", FilterOperator.Equal, Me.AdvCentro.Value, FilterType.String)
 
-                e.Filter.Add("Estado", FilterOperator.Different, Me.CmbEstadoDif1.Value)
-                e.Filter.Add("Estado", FilterOperator.Different, Me.CmbEstadoDif2.Value)
-                e.Filter.Add("Estado", FilterOperator.Equal, Me.CmbEstadoEq.Value)
+                f.Add("Estado", FilterOperator.Different, Me.CmbEstadoDif1.Value)
+                f.Add("Estado", FilterOperator.Different, Me.CmbEstadoDif2.Value)
+                f.Add("Estado", FilterOperator.Equal, Me.CmbEstadoEq.Value)
 
         End Select
     End Sub
