@@ -1,0 +1,43 @@
+' 073 Financiero, as the journal's screens reach it: the extract of the accounts (LEXTRAC, printed from the
+' journal CIDIARIO through its dialog frmExtracto: sp_RptExtractoDiarioContable).
+<TestFixture()> Public Class Registro073Tests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Ayudas.Cerrar()
+    End Sub
+
+    ' The bank account's extract of the year DIA24 from 2024-01-15: its opening balance, then entry 1's 1000 debit on top of it.
+    <Test()> Public Sub ElExtractoDaElSaldoAnteriorYElDeCadaApunte()
+        Dim ht As New Hashtable
+        ht("Ejercicio") = "DIA24"
+        Dim form As FormBase = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("CIDIARIO", Nothing, ht, Nothing))
+        ' The print command's LEXTRAC, its dialog given the dates and accepted as a user would.
+        Dim print As Janus.Windows.UI.CommandBars.UICommand = Pantallas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "Print")
+        Dim cmd = print.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().First(Function(c) TypeOf c.Tag Is ReportInfo AndAlso DirectCast(c.Tag, ReportInfo).Alias = "LEXTRAC")
+        Dim hecho As Boolean
+        Ayudas.Responder(Sub() cmd.PerformClick(), Function(t) DialogResult.OK,
+                         Sub(f)
+                             Dim ext = TryCast(f, Cyrinex.Expertis.Application.ERP.DiarioContable.frmExtracto)
+                             If ext Is Nothing OrElse hecho Then Return
+                             hecho = True
+                             ext.fwiFechaDesde.Value = #1/15/2024#
+                             ext.fwiFechaHasta.Value = #1/31/2024#
+                             ext.BeginInvoke(New System.Action(Sub() ext.cmbImprimir.PerformClick()))
+                         End Sub)
+        Dim filas() As DataRow = Ayudas.Informe().Select("IDCContable = '572000001'", "ID")
+        Assert.AreEqual("Saldo anterior", filas(0)("DescApunte"))
+        Dim venta As DataRow = filas.First(Function(r) r("NAsiento").Equals(1))
+        Assert.AreEqual(1000, venta("Debe"))
+        Assert.AreEqual(CDbl(filas(0)("Saldo")) + 1000, venta("Saldo"))
+    End Sub
+
+End Class
