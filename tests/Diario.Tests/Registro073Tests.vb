@@ -1,5 +1,7 @@
 ' 073 Financiero, as the journal's screens reach it: the extract of the accounts (LEXTRAC, printed from the
-' journal CIDIARIO through its dialog frmExtracto: sp_RptExtractoDiarioContable).
+' journal CIDIARIO through its dialog frmExtracto: sp_RptExtractoDiarioContable), and the automatic
+' reconciliation (MNTOCONBAN) of the seeded charge of a collection returned out of a remittance
+' (db/app/seed/56_073_CSB43Devoluciones.sql: vCSB43CobrosDevolucionesRemesas).
 <TestFixture()> Public Class Registro073Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -38,6 +40,33 @@
         Dim venta As DataRow = filas.First(Function(r) r("NAsiento").Equals(1))
         Assert.AreEqual(1000, venta("Debe"))
         Assert.AreEqual(CDbl(filas(0)("Saldo")) + 1000, venta("Saldo"))
+    End Sub
+
+    ' The pending charge 230003 (75.50) is the return of the collection 230001 of remittance 230001.
+    <Test()> Public Sub LaConciliacionAutomaticaLigaLaDevolucionASuCobroYSuRemesa()
+        Dim ht As New Hashtable
+        ht("IDBanco") = "2300"
+        ht("IDOficina") = "0001"
+        ht("DigitoControl") = "00"
+        ht("Cuenta") = "0000000001"
+        ht("IDCSB43") = 230001
+        Dim form As FormBase = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOCONBAN", Nothing, ht, Nothing))
+        Dim movimientos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridMovimientos")
+        Dim bo As New CSB43Movimientos
+        Try
+            movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", "230003")
+            movimientos.CheckRecord(movimientos.Row)
+            CollectionAssert.AreEqual({"Proceso Completado."}, Pantallas.Accion(form, "Conciliación Automática", Function(f, t) DialogResult.OK))
+            Dim m As DataRow = bo.SelOnPrimaryKey(230003).Rows(0)
+            Assert.AreEqual({230001, 230001, True}, {m("IDCobro"), m("IDRemesa"), m("Procesado")})
+        Finally
+            Dim dt As DataTable = bo.SelOnPrimaryKey(230003)
+            dt.Rows(0)("Procesado") = False
+            dt.Rows(0)("IDCobro") = DBNull.Value
+            dt.Rows(0)("IDRemesa") = DBNull.Value
+            bo.Update(dt)
+        End Try
     End Sub
 
 End Class

@@ -623,3 +623,12 @@ CREATE TABLE IF NOT EXISTS "tbCierreInventario" (
     "IDCierre" integer NOT NULL PRIMARY KEY, "IDEjercicio" varchar(10), "IDMesCierre" integer, "FechaCierre" timestamp,
     "Contabilizado" boolean DEFAULT false,
     "FechaCreacionAudi" timestamp, "FechaModificacionAudi" timestamp, "UsuarioAudi" varchar(50));
+
+-- The collections returned (Situacion 3, Devuelto) out of a remittance: the collection as the journal's
+-- lines of a customer remittance's return name it (IDDocumento) with its remittance (NRemesa), to which
+-- CSB43Cabecera's automatic reconciliation links a bank charge.
+CREATE OR REPLACE VIEW "vCSB43CobrosDevolucionesRemesas" AS
+SELECT c."IDCobro" AS "IDDocumento", c."IDCobro", r."IDRemesa" AS "NRemesa", r."FechaRemesa", c."IDBancoPropio",
+       c."FechaVencimiento", c."ImpVencimientoA"
+  FROM "tbCobro" c JOIN "tbRemesa" r ON r."IDRemesa" = c."IDRemesa"
+ WHERE c."Situacion" = 3;
