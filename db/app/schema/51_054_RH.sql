@@ -854,7 +854,9 @@ CREATE OR REPLACE VIEW "vCIRHBajasIT" AS
       LEFT JOIN "tbRHTipoIT" t ON t."IDTipoIT" = i."IDTipoIT";
 
 CREATE OR REPLACE VIEW "vCIRHSustitucionesIT" AS
-    SELECT b.*, b."IDOperario" AS "IDSustituto", (b."IDSustitucion" IS NOT NULL) AS "IT"
+    SELECT b.*, b."IDOperario" AS "IDSustituto", (b."IDSustitucion" IS NOT NULL) AS "IT",
+           (SELECT i."IDTipoIT" FROM "tbRHOperarioIT" i WHERE i."IDOperario" = b."IDOperarioSustituye"
+             ORDER BY i."FechaInicioIT" DESC LIMIT 1) AS "IDTipoIT"
       FROM "vCIRHContratosBase" b WHERE b."Sustitucion";
 
 CREATE OR REPLACE VIEW "vCIRHOperariosDeBaja" AS
