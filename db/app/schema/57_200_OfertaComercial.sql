@@ -19,9 +19,13 @@ CREATE OR REPLACE VIEW "frmOfertaContrato" AS
       LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
       LEFT JOIN "tbMaestroMoneda" m ON m."IDMoneda" = c."IDMoneda";
 
--- The customer's addresses a quote can go to.
+-- The mails a quote can be sent to (MntoOfertas "Enviar Oferta por E-Mail", EnviarMail): its
+-- customer's address's and its company's.
 CREATE OR REPLACE VIEW "frmOfertaContratoDireccion" AS
-    SELECT d.* FROM "tbClienteDireccion" d;
+    SELECT o."IDOfertaComercial", d."Email" AS "EmailCliente", e."Email" AS "EmailEmpresa"
+      FROM "tbOfertaComercialCabecera" o
+      LEFT JOIN "tbClienteDireccion" d ON d."IDDireccion" = o."IDDireccionCliente"
+      LEFT JOIN "tbMaestroEmpresa" e ON e."IDEmpresa" = o."IDEmpresa";
 
 -- The quote's detail lines by kind: discounts by article type or family (no article, no budget),
 -- tariffs (IDTarifa), budgets (IDPresupuesto), and the price scales of a line.
