@@ -380,7 +380,8 @@ namespace CrystalDecisions.CrystalReports.Engine
             }
             foreach (FormulaFieldDefinition f in DataDefinition.FormulaFields)
                 text.AppendLine("Formula " + f.Name + ": " + f.Text);
-            AppendData(text, DataSource);
+            // the data the document or, as the program binds it, its first table holds
+            AppendData(text, DataSource ?? (Database.Tables.Count > 0 ? Database.Tables[0].DataSource : null));
             foreach (ReportDocument sub in Subreports)
             {
                 text.AppendLine("Subreport " + sub.Name);
