@@ -22,7 +22,8 @@ CREATE OR REPLACE VIEW "vctlMntoOfertaLinea" AS
 
 -- The offers query's lines: 068's columns, then what the query filters and shows besides (the
 -- management centre, reply date, grouping, operator of the offer; the contact company and the
--- article's name; Precio, the new price the user types in to update the offered one).
+-- article's name; Precio, the new price the user types in to update the offered one; the mail and
+-- name of the supplier, else of the company, that the grouped offer is mailed to).
 CREATE OR REPLACE VIEW "vctlConsOfertasCompraOfertasCompra" AS
     SELECT c."IDOferta", l."IDLineaOferta", c."DescOferta", c."FechaOferta", c."Estado", c."IDArticulo",
            c."QOferta", c."IDUDCompra" AS "IDUDCompraOferta", c."FechaEntrega", c."IDLineaSolicitud", c."IDPedido",
@@ -31,9 +32,12 @@ CREATE OR REPLACE VIEW "vctlConsOfertasCompraOfertasCompra" AS
            l."FechaEntr", l."SuNumOferta", l."IDFormaPago", l."IDCondicionPago", l."IDDiaPago", l."IDFormaEnvio",
            l."IDCondicionEnvio",
            c."IDCentroGestion", c."FechaTopeResp", c."AgrupadorOferta", c."IDOperario" AS "IDOperarioOf",
-           l."IDEmpresa", l."DescEmpresa", a."DescArticulo", CAST(NULL AS double precision) AS "Precio"
+           l."IDEmpresa", l."DescEmpresa", a."DescArticulo", CAST(NULL AS double precision) AS "Precio",
+           coalesce(p."Email", e."Email") AS "EMail", coalesce(p."DescProveedor", e."DescEmpresa") AS "DescContacto"
       FROM "tbOfertaCabecera" c JOIN "tbOfertaLinea" l ON l."IDOferta" = c."IDOferta"
-      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = c."IDArticulo";
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = c."IDArticulo"
+      LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = l."IDProveedor"
+      LEFT JOIN "tbMaestroEmpresa" e ON e."IDEmpresa" = l."IDEmpresa";
 
 -- The maintenance work orders' planned lines an offer can be for (the offer screen's work order
 -- search, shown by the order's number).
