@@ -19,11 +19,13 @@
     ''' prints the report from its print command, choosing the first two groupings where it asks; the
     ''' report document the viewer got.
     ''' </summary>
-    Private Shared Function Imprimir(ByVal programa As String, ByVal [alias] As String, Optional ByVal tipo As String = Nothing) As Object
+    Private Shared Function Imprimir(ByVal programa As String, ByVal [alias] As String, Optional ByVal tipo As String = Nothing, Optional ByVal antes As Action(Of System.Windows.Forms.Form) = Nothing, Optional ByVal despues As Action(Of Cyrinex.Expertis.Engine.UI.CIMnto) = Nothing) As Object
         Dim form As System.Windows.Forms.Form = Nothing
         Ayudas.Responder(Sub() form = ShellSession.OpenProgram(programa), System.Windows.Forms.DialogResult.OK)
         If tipo IsNot Nothing Then CallByName(Ayudas.Control(Of System.Windows.Forms.Control)(form, tipo), "SelectedIndex", CallType.Let, 0)
+        If antes IsNot Nothing Then antes(form)
         Ayudas.SinMensajes(Sub() DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMnto).Execute())
+        If despues IsNot Nothing Then despues(DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMnto))
         Dim textos As List(Of String) = Ayudas.Responder(Sub() Ayudas.Imprimir(form, [alias]), Function(t As String) System.Windows.Forms.DialogResult.OK,
             Sub(f As System.Windows.Forms.Form)
                 If f.GetType().Name <> "frmSelAgrupacion" Then
@@ -50,6 +52,18 @@
 
     <Test()> Public Sub LaEstadisticaDeFacturasRecibeLaMoneda()
         Assert.AreEqual("'Euro'", Formula(Imprimir("ESTFACCOM", "LEFC"), "Moneda"))
+    End Sub
+
+    ''' <summary>The detailed statistics are told the screen's criteria.</summary>
+    <Test()> Public Sub LaEstadisticaDetalladaRecibeLosCriterios()
+        Dim d As Object = Imprimir("ESTFCDET", "LEFCD", Nothing, Sub(f) Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(f, "fwiProveedor").Text = "P215PROV")
+        Assert.AreEqual("'P215PROV'", Formula(d, "Proveedor"))
+    End Sub
+
+    ''' <summary>The files' invoices report binds the invoices ticked.</summary>
+    <Test()> Public Sub LasFacturasDeExpedientesSonLasMarcadas()
+        Dim d As Object = Imprimir("ESTEXPCOMP", "EXPFACT", Nothing, Nothing, Sub(f) f.CheckRecord(Ayudas.Columna(f.Grid, "NFactura").IndexOf("FC-P215-1")))
+        Assert.AreEqual({"FC-P215-1"}, (From r As DataRow In DirectCast(d.Database.Tables(0).DataSource, DataSet).Tables(0).Rows Select CStr(r("NFactura"))).ToArray())
     End Sub
 
     ''' <summary>The two-level statistics by years bind the rows computed for the groupings chosen in the dialog.</summary>
