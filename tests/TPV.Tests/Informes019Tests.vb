@@ -1,0 +1,76 @@
+' 019 ControlCaja: the reports the till's screens print reach the report viewer (issue 46): the cash
+' counts' reports filtered by their selection, the rates' listing and the transfer note bound to
+' their views, and the till's invoice the invoice dialog prints on A4.
+<TestFixture()> Public Class Informes019Tests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Ayudas.Cerrar()
+    End Sub
+
+    ''' <summary>The selection formula of the report the viewer shows last, checked to be this one.</summary>
+    Private Shared Function Seleccion(ByVal [alias] As String) As String
+        Dim visor As System.Windows.Forms.Form = ShellSession.Shell.MdiChildren.Last(Function(x) x.GetType().Name = "ReportViewer")
+        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Assert.AreEqual([alias], doc.Name)
+        Return doc.RecordSelectionFormula
+    End Function
+
+    ''' <summary>
+    ''' The cash count by sales: its count prints only once the till's day is closed (the seeded
+    ''' centre lists no till of its own to close: its handler refuses it); its sales' breakdown is
+    ''' by the centre and the day's invoices.
+    ''' </summary>
+    <Test()> Public Sub ArqueoPorVentasImprimeElDesgloseDelCentroYDelDia()
+        Dim form As System.Windows.Forms.Form = Ayudas.Abrir("TPVARQUEOV")
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvCentroGestion").Value = "TPV086"
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbDesde").Value = Date.Today
+        CollectionAssert.Contains(Ayudas.Imprimir(form, "INFARQUEO"), "No se ha cerrado la caja actual para mostrar el informe.")
+        Assert.IsEmpty(Ayudas.Imprimir(form, "INFARDES"))
+        Dim filtro As String = Seleccion("INFARDES")
+        StringAssert.Contains("TPV086", filtro)
+        StringAssert.Contains("FechaFactura", filtro)
+    End Sub
+
+    <Test()> Public Sub ArqueoDeCajaImprimeElDesgloseDelCentro()
+        Dim form As System.Windows.Forms.Form = Ayudas.Abrir("TPVARQUEO")
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvCentroGestion").Value = "TPV086"
+        Assert.IsEmpty(Ayudas.Imprimir(form, "INFARDES"))
+        StringAssert.Contains("TPV086", Seleccion("INFARDES"))
+    End Sub
+
+    <Test()> Public Sub ConsultaDeTarifasImprimeLosPreciosDeSuVista()
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = Nothing
+        Ayudas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("TPVTARIFAS"), Cyrinex.Expertis.Engine.UI.CIMnto), System.Windows.Forms.DialogResult.Yes)
+        Assert.IsEmpty(Ayudas.Imprimir(form, "LISTADOTARIFAS"))
+        Dim precio As DataRow = Ayudas.Informe().Select("IDTarifa = 'T019' AND IDArticulo = 'CAJ019-CAM'")(0)
+        Assert.AreEqual(12.1, CDbl(precio("PVP")), 0.0001)
+    End Sub
+
+    <Test()> Public Sub RecepcionDeTransferenciasImprimeElAlbaranActual()
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Ayudas.Abrir("ALBTRANS"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {190301})
+        System.Windows.Forms.Application.DoEvents()
+        Assert.IsEmpty(Ayudas.Imprimir(form, "ALBTRANS"))
+        Dim lineas As DataTable = Ayudas.Informe()
+        Assert.AreEqual("AT019-1", lineas.Rows(0)("NAlbaranTransferencia"))
+        CollectionAssert.Contains(lineas.AsEnumerable().Select(Function(r) r("IDArticulo")).ToList(), "CAJ019-LIB")
+    End Sub
+
+    ''' <summary>The invoice dialog the sales control opens over an invoiced ticket prints the invoice on A4.</summary>
+    <Test()> Public Sub DialogoDeFacturaImprimeLaFacturaEnA4()
+        Dim dialogo As New Cyrinex.Expertis.Application.ERP.ControlCaja.frmFactura
+        dialogo.dtFactura = New Cyrinex.Expertis.Business.Negocio.FacturaVentaCabecera().SelOnPrimaryKey(110001)
+        Ayudas.Responder(Sub() dialogo.AbrirFormulario(), Function(t) System.Windows.Forms.DialogResult.OK,
+                         Sub(f) Ayudas.Control(Of System.Windows.Forms.Button)(f, "btnImprimirA4").PerformClick())
+        StringAssert.Contains("110001", Seleccion("IFVATPV"))
+    End Sub
+
+End Class
