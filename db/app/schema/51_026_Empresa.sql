@@ -275,14 +275,17 @@ CREATE OR REPLACE VIEW "AdvEmpresaPersonaContacto" AS
 
 -- Queries (CI) -----------------------------------------------------------------------------------
 
--- The companies (CIEmpresas), alone and with each of their categories.
+-- The companies (CIEmpresas), alone and with each of their categories; their country's name and
+-- whether it is abroad, which their address labels print.
 CREATE OR REPLACE VIEW "CICtlEmpresas" AS
     SELECT e."IDEmpresa", e."DescEmpresa", e."RazonSocial", e."CifCliente", e."DescActividad", e."IDCNAE",
            c."DescCNAE", e."IDFacturacion", e."Direccion", e."CodPostal", e."Poblacion", e."Provincia", e."IDPais",
            e."Telefono1", e."Fax", e."Email", e."Web", e."Texto",
            (SELECT TRIM(COALESCE(p."Nombre", '') || ' ' || COALESCE(p."Apellido1", '')) FROM "tbEmpresaPersona" p
-             WHERE p."IDEmpresa" = e."IDEmpresa" ORDER BY p."Predeterminada" DESC, p."IDPersona" LIMIT 1) AS "PersonaContacto"
-      FROM "tbMaestroEmpresa" e LEFT JOIN "tbMaestroCNAE" c ON c."IDCNAE" = e."IDCNAE";
+             WHERE p."IDEmpresa" = e."IDEmpresa" ORDER BY p."Predeterminada" DESC, p."IDPersona" LIMIT 1) AS "PersonaContacto",
+           pa."DescPais", pa."Extranjero"
+      FROM "tbMaestroEmpresa" e LEFT JOIN "tbMaestroCNAE" c ON c."IDCNAE" = e."IDCNAE"
+      LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = e."IDPais";
 
 CREATE OR REPLACE VIEW "CICTLEmpresaConCategoriaEmpresa" AS
     SELECT v.*, ec."IDCategoriaEmpresa", ce."DescCategoriaEmpresa", ec."Valor"
