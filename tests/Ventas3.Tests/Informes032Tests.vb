@@ -1,0 +1,27 @@
+' 032 FacturaVenta: MFACTV's invoice certificates print the current invoice (issue 46).
+<TestFixture()> Public Class Informes032Tests
+
+    <OneTimeSetUp()> Public Sub Abrir()
+        ShellSession.Open()
+    End Sub
+
+    <OneTimeTearDown()> Public Sub Cerrar()
+        ShellSession.Close()
+    End Sub
+
+    <TearDown()> Public Sub CerrarProgramas()
+        Ayudas.Cerrar()
+    End Sub
+
+    <Test()> Public Sub ElCertificadoDeLaFacturaSeFiltraPorLaFacturaActual()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MFACTV"), SimpleMnto)
+        Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {320001}))
+        ' The export dialog it asks through is accepted as it comes.
+        Ayudas.Imprimir(form, "FACTCERTDES")
+        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
+        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Assert.AreEqual("FACTCERTDES", doc.Name)
+        StringAssert.Contains("320001", doc.RecordSelectionFormula)
+    End Sub
+
+End Class
