@@ -24,15 +24,23 @@
     End Function
 
     ''' <summary>
-    ''' The cash count by sales: its count prints only once the till's day is closed (the seeded
-    ''' centre lists no till of its own to close: its handler refuses it); its sales' breakdown is
-    ''' by the centre and the day's invoices.
+    ''' The cash count by sales of the shop's till C019 today, closed: its count prints by the till,
+    ''' its sales' breakdown by the centre and the day's invoices.
     ''' </summary>
-    <Test()> Public Sub ArqueoPorVentasImprimeElDesgloseDelCentroYDelDia()
+    <Test()> Public Sub ArqueoPorVentasImprimeElArqueoCerradoYElDesgloseDelCentro()
         Dim form As System.Windows.Forms.Form = Ayudas.Abrir("TPVARQUEOV")
         Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvCentroGestion").Value = "TPV086"
         Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbDesde").Value = Date.Today
-        CollectionAssert.Contains(Ayudas.Imprimir(form, "INFARQUEO"), "No se ha cerrado la caja actual para mostrar el informe.")
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbHasta").Value = Date.Today
+        Dim tab As Janus.Windows.UI.Tab.UITab = Ayudas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "tbCtlArqueo")
+        tab.SelectedTab = tab.TabPages("tbResumenEco")
+        ' The centre's day first (its summary's amounts are worked out), then its till C019.
+        Ayudas.SinMensajes(Sub() DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMntoBase).Execute())
+        Ayudas.Control(Of System.Windows.Forms.Control)(form, "CmbTPV").Text = "C019"
+        Ayudas.SinMensajes(Sub() DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMntoBase).Execute())
+        Ayudas.Accion(DirectCast(form, Cyrinex.Expertis.Engine.UI.FormBase), "Arqueo: Cierre", Function(t) System.Windows.Forms.DialogResult.OK)
+        Assert.IsEmpty(Ayudas.Imprimir(form, "INFARQUEO"))
+        StringAssert.Contains("C019", Seleccion("INFARQUEO"))
         Assert.IsEmpty(Ayudas.Imprimir(form, "INFARDES"))
         Dim filtro As String = Seleccion("INFARDES")
         StringAssert.Contains("TPV086", filtro)

@@ -84,7 +84,7 @@ CREATE VIEW "vFrmCentroGestFP" AS
 
 CREATE TABLE IF NOT EXISTS "tbPCCentroGestion" (
     "IDCentroGestion" varchar(10) NOT NULL,
-    "IDMaquina" varchar(50) NOT NULL,
+    "IDMaquina" uuid NOT NULL,
     "IDTPV" varchar(10),
     "IDContadorTicket" varchar(10),
     "IDContadorFactura" varchar(10),

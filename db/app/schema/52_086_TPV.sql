@@ -49,7 +49,7 @@ CREATE TABLE "tbTPVCaja" (
     "HoraDesde" timestamp,
     "HoraHasta" timestamp,
     "SaldoInicial" double precision DEFAULT 0,
-    "SaldoFinal" double precision,
+    "SaldoFinal" double precision DEFAULT 0,
     "DiferenciaCaja" double precision DEFAULT 0,
     "Cerrado" boolean DEFAULT false,
     "FechaCreacionAudi" timestamp,
