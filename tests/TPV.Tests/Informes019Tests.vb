@@ -47,9 +47,21 @@
         StringAssert.Contains("FechaFactura", filtro)
     End Sub
 
-    <Test()> Public Sub ArqueoDeCajaImprimeElDesgloseDelCentro()
+    ''' <summary>The cash count of the till C019's closed session today prints by that session; its sales' breakdown by the centre.</summary>
+    <Test()> Public Sub ArqueoDeCajaImprimeElCierreElegidoYElDesgloseDelCentro()
         Dim form As System.Windows.Forms.Form = Ayudas.Abrir("TPVARQUEO")
         Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvCentroGestion").Value = "TPV086"
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbDesde").Value = Date.Today
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbHasta").Value = Date.Today
+        Dim tab As Janus.Windows.UI.Tab.UITab = Ayudas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "tbCtlArqueo")
+        tab.SelectedTab = tab.TabPages("tbResumenEco")
+        Ayudas.SinMensajes(Sub() DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMntoBase).Execute())
+        Ayudas.Control(Of System.Windows.Forms.Control)(form, "CmbTPV").Text = "C019"
+        Ayudas.SinMensajes(Sub() DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMntoBase).Execute())
+        Ayudas.Valor(form, "CmbCierres", 190901)
+        Ayudas.SinMensajes(Sub() DirectCast(form, Cyrinex.Expertis.Engine.UI.CIMntoBase).Execute())
+        Assert.IsEmpty(Ayudas.Imprimir(form, "INFARQUEO"))
+        StringAssert.Contains("190901", Seleccion("INFARQUEO"))
         Assert.IsEmpty(Ayudas.Imprimir(form, "INFARDES"))
         StringAssert.Contains("TPV086", Seleccion("INFARDES"))
     End Sub
