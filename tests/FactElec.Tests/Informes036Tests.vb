@@ -1,6 +1,5 @@
 ' 036 ImpresionFacturasVenta: MNTPRINTFV lists the DAA print (BDGDAAALL), whose handler prints in
-' its place the excise models of the ticked invoices' DAAs, and asks for invoices when none is
-' ticked (issue 46).
+' its place the excise models of the ticked invoices' DAAs (issue 46).
 <TestFixture()> Public Class Informes036Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -15,10 +14,16 @@
         Ayudas.Cerrar()
     End Sub
 
-    <Test()> Public Sub LosDAADeLasFacturasPidenFacturasMarcadas()
+    <Test()> Public Sub LosDAADeLasFacturasImprimenElModelo501DeLaExportacion()
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("MNTPRINTFV"), CIMnto)
         Ayudas.SinMensajes(Sub() form.Execute())
         CollectionAssert.AreEqual({"No se han seleccionado registros."}, Ayudas.Imprimir(form, "BDGDAAALL"))
+        form.Grid.CheckRecord(Ayudas.Fila(form.Grid, "NFactura", "FV036-1"))
+        Assert.IsEmpty(Ayudas.Imprimir(form, "BDGDAAALL"))
+        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
+        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Assert.AreEqual("BDGMODELO501", doc.Name)
+        StringAssert.Contains("e7100000-0000-0000-0000-000000036501", doc.RecordSelectionFormula.ToLower())
     End Sub
 
 End Class
