@@ -5,12 +5,12 @@
 -- queries of its consultation screens (CI*).
 
 CREATE TABLE "tbRHAgrupacionTripartita" (
-    "IDAgrupacion" varchar(25) NOT NULL,
+    "IDAgrupacionTripartita" varchar(25) NOT NULL,
     "DescAgrupacion" varchar(300),
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
-    PRIMARY KEY ("IDAgrupacion")
+    PRIMARY KEY ("IDAgrupacionTripartita")
 );
 
 CREATE TABLE "tbRHAgrupacionTripartitaSesion" (
@@ -267,6 +267,9 @@ ALTER TABLE "tbRHAgrupacionTripartita" ADD COLUMN IF NOT EXISTS "Numero" numeric
 ALTER TABLE "tbRHAgrupacionTripartita" ADD COLUMN IF NOT EXISTS "Texto" varchar(300);
 ALTER TABLE "tbRHAgrupacionTripartitaSesion" ADD COLUMN IF NOT EXISTS "SesionNum" varchar(300);
 ALTER TABLE "tbRHAgrupacionTripartitaSesion" ADD COLUMN IF NOT EXISTS "Turno" varchar(300);
+ALTER TABLE "tbRHAgrupacionTripartitaSesion" ADD COLUMN IF NOT EXISTS "IDAgrupacionTripartita" varchar(25);
+ALTER TABLE "tbRHAgrupacionTripartitaSesion" ADD COLUMN IF NOT EXISTS "Fecha" timestamp;
+ALTER TABLE "tbRHAgrupacionTripartitaSesion" ADD COLUMN IF NOT EXISTS "Horario" varchar(300);
 ALTER TABLE "tbRHEmpresa" ADD COLUMN IF NOT EXISTS "Agrupacion" varchar(300);
 ALTER TABLE "tbRHEmpresa" ADD COLUMN IF NOT EXISTS "IDFactor" varchar(300);
 ALTER TABLE "tbRHEncuesta" ADD COLUMN IF NOT EXISTS "Tipo" integer;
@@ -397,8 +400,8 @@ CREATE OR REPLACE VIEW "vMntoRHAccionFormacion" AS
       FROM "tbRHAccionFormacion" t;
 
 CREATE OR REPLACE VIEW "vMntoRHAccionFormativaEncuesta" AS
-    SELECT t.*
-      FROM "tbRHEncuestaRespuestas" t;
+    SELECT t.*, e."IDAccion"
+      FROM "tbRHEncuestaRespuestas" t JOIN "tbRHEncuesta" e ON e."IDEncuesta" = t."IDEncuesta";
 
 CREATE OR REPLACE VIEW "vMntoRHAccionParticipante" AS
     SELECT t.*
@@ -423,6 +426,14 @@ CREATE OR REPLACE VIEW "vMntoRHEmpresa" AS
 CREATE OR REPLACE VIEW "vMntoRHEvalAgrupEmpresa" AS
     SELECT t.*
       FROM "tbRHEvalAgrupEmpresa" t;
+
+-- The factors a company evaluates (MntoEvalOficioEmpresa, MntoEvaluaciones), grouped by their type, in order.
+CREATE OR REPLACE VIEW "vMntoEvalOficioEmpresaFactores" AS
+    SELECT fe."IDEmpresa", f."IDFactor", f."DescFactor", tf."DescTipoFactor" AS "Agrupacion"
+      FROM "tbRHEvalFactorEmpresa" fe JOIN "tbRHEvalFactor" f ON f."IDFactor" = fe."IDFactor"
+      LEFT JOIN "tbRHEvalTipoFactor" tf ON tf."IDTipoFactor" = f."IDTipoFactor"
+      LEFT JOIN "tbRHEvalAgrup" a ON a."IDEvalAgrup" = tf."IDEvalAgrup"
+     ORDER BY a."Orden", tf."Orden", f."Orden";
 
 CREATE OR REPLACE VIEW "vMntoRHEvalOficioDet" AS
     SELECT t.*
@@ -722,10 +733,6 @@ CREATE OR REPLACE VIEW "vMntoRHIdiomaTitulo" AS
     SELECT t.*
       FROM "tbRHIdiomaTitulo" t;
 
-CREATE OR REPLACE VIEW "vMntoRHOPContratosFMedica" AS
-    SELECT t.*
-      FROM "tbRHOperarioContrato" t;
-
 CREATE OR REPLACE VIEW "vMntoRHOpReconocimientoFT" AS
     SELECT t.*
       FROM "tbRHOperarioReconocimiento" t;
@@ -813,6 +820,11 @@ CREATE OR REPLACE VIEW "vMntoRHOperarioContrato" AS
       LEFT JOIN LATERAL (SELECT x."DescCategoria" FROM "tbRHOperarioContrato" x
                           WHERE x."IDOperario" = c."IDOperarioSustituye" AND x."Activo" LIMIT 1) cs ON true
       LEFT JOIN "tbRHSubvencion" sb ON sb."IDSubvencion" = c."IDSubvencion";
+
+-- The contracts of the medical file (MntoFichaMedica), with the descriptions its contract panel shows.
+CREATE OR REPLACE VIEW "vMntoRHOPContratosFMedica" AS
+    SELECT t.*, cb."DescCausaBaja"
+      FROM "vMntoRHOperarioContrato" t LEFT JOIN "tbRHCausaBaja" cb ON cb."IDCausaBaja" = t."IDCausaBaja";
 
 -- The queries of the human resources consultation screens (054 CI*): employees with their
 -- contract, company and section, the disability that the statistics count (Estadistica: 1 when the

@@ -14,7 +14,8 @@ INSERT INTO tbrhsancion (idsancion, descsancion) VALUES ('LEVE', 'Falta leve');
 INSERT INTO tbrhsubvencion (idsubvencion, descsubvencion) VALUES ('JOV', 'Contratación de jóvenes');
 INSERT INTO tbrhtipocarnet (idcarnet, desccarnet) VALUES ('B', 'Turismo');
 INSERT INTO tbrhtipoencuesta (idtipoencuesta, desctipoencuesta) VALUES ('SAT', 'Satisfacción');
-INSERT INTO tbrhagrupaciontripartita (idagrupacion, descagrupacion) VALUES ('AG1', 'Agrupación comarcal');
+INSERT INTO tbrhagrupaciontripartita (idagrupaciontripartita, descagrupacion) VALUES ('AG1', 'Agrupación comarcal');
+INSERT INTO tbrhagrupaciontripartitasesion (idsesion, idagrupaciontripartita, sesionnum, fecha, horario) VALUES ('AG1-1', 'AG1', '1', '2024-03-04', '9:00 a 13:00');
 INSERT INTO tbrhittipolesion (idtipolesion, desctipolesion) VALUES ('CONT', 'Contusión');
 INSERT INTO tbrhitlugar (idlugar, desclugar) VALUES ('CT', 'En el centro de trabajo');
 INSERT INTO tbrhpatologia (idpatologia, descpatologia) VALUES ('LUMB', 'Lumbalgia') ON CONFLICT DO NOTHING;
@@ -22,3 +23,11 @@ INSERT INTO tbrhprueba (idprueba, descprueba) VALUES ('AUD', 'Audiometría') ON 
 INSERT INTO tbrhvacuna (idvacuna, descvacuna) VALUES ('TET', 'Tétanos') ON CONFLICT DO NOTHING;
 INSERT INTO tbrhtiporeconocimiento (idtiporeconocimiento, desctiporeconocimiento) VALUES ('ANUAL', 'Reconocimiento anual') ON CONFLICT DO NOTHING;
 INSERT INTO tbrhaccionformacionparticipante (idaccion, idoperario) VALUES (900005, 'RH01') ON CONFLICT DO NOTHING;
+-- The survey answered by the training action's participant, and the factor company E1 evaluates.
+INSERT INTO tbrhencuestaresultado (idresultado, descresultado, valoracion) VALUES ('R054BIEN', 'Bien', 8);
+INSERT INTO tbrhencuesta (idencuesta, idtipoencuesta, fecha, idoperario, idaccion) VALUES (540001, 'SAT', '2024-06-03', 'RH01', 900005);
+INSERT INTO tbrhencuestarespuestas (idencuestarespuesta, idencuesta, idresultado, valoracion) VALUES (540001, 540001, 'R054BIEN', 8);
+INSERT INTO tbrhevalagrup (idevalagrup, descevalagrup, orden) VALUES ('COMP', 'Competencias', 1);
+INSERT INTO tbrhevaltipofactor (idtipofactor, desctipofactor, idevalagrup, orden) VALUES ('TEC', 'Técnicos', 'COMP', 1);
+INSERT INTO tbrhevalfactor (idfactor, descfactor, idtipofactor, orden) VALUES ('CAL', 'Calidad', 'TEC', 1);
+INSERT INTO tbrhevalfactorempresa (idempresa, idfactor, maximo) VALUES ('E1', 'CAL', 3);

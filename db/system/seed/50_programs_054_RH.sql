@@ -2,7 +2,7 @@
 -- training, occupational health, evaluation, risk prevention, organisation), one program and menu
 -- item each; the entities of the masters its screens keep (082 Business.RH classes).
 SELECT standin.seed_entity('RHAccionParticipante', 'tbRHAccionFormacionParticipante', 'Cyrinex.Expertis.Business.RH.RHAccionParticipante', 'Expertis.Business.RH', NULL, '{IDAccion,IDOperario}', '{}');
-SELECT standin.seed_entity('RHAgrupacionTripartita', 'tbRHAgrupacionTripartita', 'Cyrinex.Expertis.Business.RH.RHAgrupacionTripartita', 'Expertis.Business.RH', 'DescAgrupacion', '{IDAgrupacion}', '{DescAgrupacion}');
+SELECT standin.seed_entity('RHAgrupacionTripartita', 'tbRHAgrupacionTripartita', 'Cyrinex.Expertis.Business.RH.RHAgrupacionTripartita', 'Expertis.Business.RH', 'DescAgrupacion', '{IDAgrupacionTripartita}', '{DescAgrupacion}');
 SELECT standin.seed_entity('RHAgrupacionTripartitaSesion', 'tbRHAgrupacionTripartitaSesion', 'Cyrinex.Expertis.Business.RH.RHAgrupacionTripartitaSesion', 'Expertis.Business.RH', 'DescSesion', '{IDSesion}', '{DescSesion}');
 SELECT standin.seed_entity('RHAptitud', 'tbRHAptitud', 'Cyrinex.Expertis.Business.RH.RHAptitud', 'Expertis.Business.RH', 'DescAptitud', '{IDAptitud}', '{DescAptitud}');
 SELECT standin.seed_entity('RHColectivo', 'tbRHColectivo', 'Cyrinex.Expertis.Business.RH.RHColectivo', 'Expertis.Business.RH', 'DescColectivo', '{IDColectivo}', '{DescColectivo}');

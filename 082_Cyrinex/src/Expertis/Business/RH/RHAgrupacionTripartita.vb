@@ -1,6 +1,6 @@
 Namespace Expertis.Business.RH
 
-    ''' <summary>RHAgrupacionTripartita (tbRHAgrupacionTripartita: IDAgrupacion, DescAgrupacion), kept by the human resources screens (054).</summary>
+    ''' <summary>RHAgrupacionTripartita (tbRHAgrupacionTripartita: IDAgrupacionTripartita, DescAgrupacion), kept by the human resources screens (054).</summary>
     Public Class RHAgrupacionTripartita
         Inherits BusinessHelper
 
