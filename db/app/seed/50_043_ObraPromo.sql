@@ -7,6 +7,13 @@ INSERT INTO tbmaestrocontador (idcontador, desccontador, texto, contador, longit
 VALUES ('FVPRO', 'Facturas de promociones', 'FP', 1, 6, false, 1, 999999) ON CONFLICT DO NOTHING;
 INSERT INTO tbentidadcontador (entidad, idcontador, predeterminado) VALUES ('FacturaVentaCabecera', 'FVPRO', false) ON CONFLICT DO NOTHING;
 
+-- The default fiscal year (book A) of 2024, the year of 078's works that the promotions screen shows
+-- first (its accounts' descriptions are read in the default year of the work's start date).
+INSERT INTO tbmaestroejercicio (idejercicio, descejercicio, fechadesde, fechahasta, digitosauxiliar, nasiento,
+                                predeterminado, aiva, monedaa, monedab, ultimomescerrado)
+VALUES ('OBR24', 'Obras 2024', '2024-01-01', '2024-12-31', 10, 1, true, true, 'EUR', 'EUR', 0)
+ON CONFLICT DO NOTHING;
+
 INSERT INTO tbobracabecera (idobra, nobra, descobra, idtipoobra, tipomnto, estado, nivel, fechainicio, fechafin,
                             idmoneda, cambioa, cambiob, idtipoiva, direccion, poblacion, provincia)
 VALUES (4300100, 'PR-043', 'Residencial Los Olivos', 'GEN', 2, 0, 0, '2026-01-15', '2027-12-31', 'EUR', 1, 1, 'O21',
