@@ -44,6 +44,7 @@ Partial Class MntoEmpresa
         Me.lblProveedor = New Cyrinex.Expertis.Engine.UI.Label
         Me.txtIDProveedor = New Cyrinex.Expertis.Engine.UI.TextBox
         Me.TabEmpresa = New Cyrinex.Expertis.Engine.UI.Tab
+        Me.BFEmpresa = New Cyrinex.Expertis.Application.ERP.Empresa.FichaEmpresa
         Me.TabPageDatosGenerales = New Janus.Windows.UI.Tab.UITabPage
         Me.pnlDatosGeneralesFill = New Cyrinex.Expertis.Engine.UI.Panel
         Me.lblTexto = New Cyrinex.Expertis.Engine.UI.Label
@@ -272,6 +273,8 @@ Partial Class MntoEmpresa
         'MainPanel
         '
         Me.MainPanel.Controls.Add(Me.TabEmpresa)
+        Me.MainPanel.Controls.Add(Me.BFEmpresa)
+        Me.BFEmpresa.Dock = System.Windows.Forms.DockStyle.Top
         Me.MainPanel.Controls.Add(Me.pnlProveedor)
         Me.MainPanel.Controls.Add(Me.pnlCliente)
         Me.MainPanel.Controls.Add(Me.pnlCabecera)
