@@ -54,6 +54,7 @@ SELECT standin.seed_program('Empresa', 'Maestros CRM', 'SITUACIONACTIVIDAD', 'Si
                             'Cyrinex.Expertis.Application.ERP.Empresa.MntoSituacionActividad');
 SELECT standin.seed_program('Empresa', 'Maestros CRM', 'CAMPANA', 'Campañas', 'Expertis.Application.ERP.Empresa',
                             'Cyrinex.Expertis.Application.ERP.Empresa.MntoCampana');
+UPDATE xprogram SET imagen = 'Campana.ico' WHERE alias = 'CAMPANA';
 SELECT standin.seed_program('Empresa', 'Maestros CRM', 'VENDEDOR', 'Vendedores CRM', 'Expertis.Application.ERP.Empresa',
                             'Cyrinex.Expertis.Application.ERP.Empresa.MntoVendedor');
 SELECT standin.seed_program('Empresa', 'Maestros CRM', 'VENDEDORTPV', 'Vendedores TPV', 'Expertis.Application.ERP.Empresa',
