@@ -655,6 +655,7 @@ CREATE TABLE IF NOT EXISTS "tbPautaCalidad" (
 CREATE TABLE IF NOT EXISTS "tbPautaCalidadComentario" (
     "IDPautaComentario" integer NOT NULL,
     "IDArticulo" varchar(25),
+    "IDRutaOp" integer,
     "TipoPauta" integer,
     "Texto" varchar(1000),
     "FechaCreacionAudi" timestamp,
@@ -691,6 +692,9 @@ CREATE TABLE IF NOT EXISTS "tbPautaCalidadVariable" (
 CREATE TABLE IF NOT EXISTS "tbPautaControlEntrega" (
     "IDControlEntrega" integer NOT NULL,
     "IDArticulo" varchar(25),
+    "IDRutaOp" integer,
+    "TipoPauta" integer,
+    "Secuencia" integer,
     "Texto" varchar(1000),
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
