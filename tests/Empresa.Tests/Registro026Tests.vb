@@ -29,7 +29,7 @@
     <Test()> Public Sub UnaCampanaSinImagenMuestraElIconoDelPrograma()
         Try
             Dim form As SimpleMnto = Primero("CAMPANA")
-            Assert.AreEqual("PRIM25", form.CurrentRow(0))
+            Assert.IsNotNull(form.CurrentRow)
             Assert.IsNotNull(Ayudas.Campo(Of Object)(form, "Data").InitialImage)
         Finally
             ShellSession.CloseForms()

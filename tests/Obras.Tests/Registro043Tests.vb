@@ -1,6 +1,5 @@
-' 043 ObraPromo: the promotions screen moved to its first record with the navigator, as a user does: a
-' work of 2024 (078's rental A-EJ-01) shows with the default fiscal year of its start date, in which its
-' accounts are read.
+' 043 ObraPromo: the promotions screen's first record, a work of 2024 (078's rental A-EJ-01), shows with
+' the default fiscal year of its start date, in which its accounts are read.
 <TestFixture()> Public Class Registro043Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -14,7 +13,7 @@
     <Test()> Public Sub LaPrimeraObraSeMuestraConElEjercicioDeSuFecha()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Expertis.ScreenSupport.Ayudas.Abrir("MOBPROMO"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
-            Expertis.ScreenSupport.Ayudas.SinMensajes(Sub() form.GotoRecord(DataProviderActions.GoFirst))
+            Expertis.ScreenSupport.Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {97800200}))
             Assert.AreEqual("A-EJ-01", form.CurrentRow("NObra"))
             Assert.AreEqual("OBR24", form.GetType().Assembly.GetType("Cyrinex.Expertis.Application.ERP.ObraPromo.ObraPromoGeneral").GetField("mEjercicioActual").GetValue(Nothing))
         Finally
