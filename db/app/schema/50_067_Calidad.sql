@@ -16,7 +16,7 @@
 CREATE TABLE IF NOT EXISTS "tbAMFEAdoptada" (
     "IDAdoptada" integer NOT NULL,
     "DescAdoptada" varchar(300),
-    "IDCausa" varchar(25),
+    "IDCausa" integer,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -25,7 +25,7 @@ CREATE TABLE IF NOT EXISTS "tbAMFEAdoptada" (
 
 -- tbAMFECausa (entity AMFECausa).
 CREATE TABLE IF NOT EXISTS "tbAMFECausa" (
-    "IDCausa" varchar(25) NOT NULL,
+    "IDCausa" integer NOT NULL,
     "DescCausa" varchar(300),
     "IDModoFallo" integer,
     "FechaCreacionAudi" timestamp,
@@ -74,7 +74,7 @@ CREATE TABLE IF NOT EXISTS "tbAMFEModoFallo" (
 CREATE TABLE IF NOT EXISTS "tbAMFERecomendada" (
     "IDRecomendada" integer NOT NULL,
     "DescRecomendada" varchar(300),
-    "IDCausa" varchar(25),
+    "IDCausa" integer,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -127,6 +127,8 @@ CREATE TABLE IF NOT EXISTS "tbAuditoriaProcedimientoChequeos" (
     "IDChequeo" varchar(25),
     "IDLineaAuditoria" integer,
     "Puntos" integer,
+    "TipoChequeo" integer DEFAULT 0,
+    "Diferencias" text,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -1065,11 +1067,11 @@ SELECT cv."IDCaracteristica", cv."IDVariable", v."DescVariable"
   FROM "tbCaracteristicaVariable" cv
   LEFT JOIN "tbMaestroVariable" v ON v."IDVariable" = cv."IDVariable";
 
--- The points of each check of a procedure audit's lines.
+-- The points of a procedure audit's line by type of check (quality 0, implementation 1), summed.
 CREATE OR REPLACE VIEW "vfrmAuditoriaProcedimientoPuntos" AS
-SELECT c."IDauditoriaChequeo", c."IDLineaAuditoria", c."IDChequeo", c."Puntos", ch."DescChequeo"
+SELECT c."IDLineaAuditoria", c."TipoChequeo", SUM(COALESCE(c."Puntos", 0)) AS "SumaPuntos"
   FROM "tbAuditoriaProcedimientoChequeos" c
-  LEFT JOIN "tbMaestroChequeo" ch ON ch."IDChequeo" = c."IDChequeo";
+ GROUP BY c."IDLineaAuditoria", c."TipoChequeo";
 
 -- Per supplier and reception date, the receptions (one row each) and the demerits of their lines.
 CREATE OR REPLACE VIEW "vNegProveedorNumeroRecepciones" AS
