@@ -1,0 +1,3 @@
+-- 017: the configurator's look-up tables and their characteristics, which the formula editor searches.
+SELECT standin.seed_entity('CfgTablaCabecera', 'tbCfgTablaCabecera', 'Cyrinex.Expertis.Business.Configurador.CfgTablaCabecera', 'Expertis.Business.Configurador', 'DescTabla', '{IDTabla}', '{DescTabla,IDCaracteristica1,IDCaracteristica2}');
+SELECT standin.seed_entity('CfgTablaCaracteristica', 'tbCfgTablaCaracteristica', 'Cyrinex.Expertis.Business.Configurador.CfgTablaCaracteristica', 'Expertis.Business.Configurador', 'DescCaracteristica', '{IDTabla,IDCaracteristica}', '{DescCaracteristica}');
