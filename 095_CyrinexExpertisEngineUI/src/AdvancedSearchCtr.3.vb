@@ -793,9 +793,10 @@ Partial Public Class AdvancedSearchCtr
                             val2 = currentoritem.SecondControl.Text
                         End If
 
-                        ' For Between, the DateRange control builds its own filter; an empty
-                        ' range adds nothing.
-                        If CInt(currentoritem.CtrOperator.Value) = ASearchFilterOperator.Between Then 'si es fecha
+                        ' For the date range (the operator whose first control is a DateRange,
+                        ' OperatorSelected), the DateRange control builds its own filter; an empty
+                        ' range adds nothing. Range (Between) takes its two values below.
+                        If CInt(currentoritem.CtrOperator.Value) = ASearchFilterOperator.DateRange Then 'si es fecha
                             If CType(currentoritem.FirstControl, DateRange).value IsNot Nothing Then
                                 secondary_filter.Add(CType(currentoritem.FirstControl, DateRange).Filter)
                             End If
