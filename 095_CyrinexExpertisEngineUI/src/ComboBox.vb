@@ -840,6 +840,14 @@ Public Class ComboBox
                         For Each col As DataColumn In cols
                             DropDownList.Columns.Add(col.ColumnName, Janus.Windows.GridEX.ColumnType.Text)
                         Next
+                        ' A view of the session's enumerations (EnumData.EnumView) is keyed on its
+                        ' Value and shows its Text alone, as an EnumData source is (below).
+                        If cols.Contains(EnumData.MemberNameFieldKey) AndAlso cols.Contains(EnumData.ValueFieldKey) AndAlso cols.Contains(EnumData.TextFieldKey) Then
+                            If Len(ValueMember) = 0 Then ValueMember = EnumData.ValueFieldKey
+                            For Each c As Janus.Windows.GridEX.GridEXColumn In DropDownList.Columns
+                                c.Visible = (c.DataMember = EnumData.TextFieldKey)
+                            Next
+                        End If
                     End If
                     If DropDownList.Columns.Count > 0 Then
                         ' With no members set, the first column serves as both the key and the
