@@ -1,5 +1,6 @@
 ' The engine's lists of db/system/seed/50_programs_095_Enumeraciones.sql, as 095 reads them through
-' EnumData.EnumView from the session's enumerations: the advanced search's operators.
+' EnumData.EnumView from the session's enumerations: the advanced search's operators and the report
+' viewer's send-by-mail formats.
 <TestFixture()> Public Class Enumeraciones095Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -40,6 +41,28 @@
                 Assert.AreEqual(New String() {"TJ019", "TJ086"}, Ayudas.Columna(Pantallas.Campo(Of GridEX)(ctr, "GridAdvSearch"), "IDFormaPago").OrderBy(Function(x) x).ToArray())
             Next
         End Using
+    End Sub
+
+    <Test()> Public Sub ElEnvioPorCorreoDelVisorOfreceLosFormatos()
+        ' The rates' listing (LTA) of MTAR in the viewer, whose "send by mail" opens ExportToMailDialog.
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MTAR"), SimpleMnto)
+        Try
+            Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"TGEN"}))
+            Ayudas.Imprimir(form, "LTA")
+            Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
+            Dim formatos As String() = Nothing
+            Ayudas.Responder(Sub() Pantallas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(visor, "ExportToMail").PerformClick(),
+                             Function(texto As String) DialogResult.OK,
+                             Sub(d As Form)
+                                 formatos = (From r As DataRowView In DirectCast(Pantallas.Campo(Of Janus.Windows.GridEX.EditControls.MultiColumnCombo)(d, "FormatCombo").DataSource, DataView) Select CStr(r("Text"))).ToArray()
+                                 d.DialogResult = DialogResult.Cancel
+                                 d.Close()
+                             End Sub)
+            Assert.AreEqual(9, formatos.Length)
+            CollectionAssert.Contains(formatos, "PDF (*.pdf)")
+        Finally
+            Ayudas.Cerrar()
+        End Try
     End Sub
 
 End Class
