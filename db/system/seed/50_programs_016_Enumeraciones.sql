@@ -1,6 +1,8 @@
 -- The customer's invoicing and grouping combos (016 MntoClientes): 097 enums of the same names; their
 -- values are the customer's columns (TipoFacturacion, PeriodoFacturacion, AgrupAlbaran, ..., IDTipoAsiento,
--- whose VT_Exento the invoice posting settles at once, 073 PrcAddApuntesFV).
+-- whose VT_Exento the invoice posting settles at once, 073 PrcAddApuntesFV); its EDI check (enumVerificarEDI,
+-- VerificarEDI, by 097's own names: 035 and 208 compare it under their aliases) and its buyers' grid's
+-- property regime (opccRegimen, tbObraPromoClienteComprador.Regimen).
 INSERT INTO xenumerate (nombenum, nombmiembro, valor)
 VALUES ('enummcTipoFacturacion', 'mcGeneral', 0), ('enummcTipoFacturacion', 'mcAutoFacturacion', 1),
        ('enummcPeriodoFacturacion', 'mcDiaria', 0), ('enummcPeriodoFacturacion', 'mcSemanal', 1),
@@ -19,7 +21,10 @@ VALUES ('enummcTipoFacturacion', 'mcGeneral', 0), ('enummcTipoFacturacion', 'mcA
        ('enumocSegurosTipoImporte', 'ocImporteNeto', 0), ('enumocSegurosTipoImporte', 'ocImporteBruto', 1),
        ('enumTipoAsientoFV', 'taClienteConCobroNNyNC', 0), ('enumTipoAsientoFV', 'taClienteConCobroCyNC', 1),
        ('enumTipoAsientoFV', 'taClienteSinCobro', 2), ('enumTipoAsientoFV', 'taBancoSinCobro', 3),
-       ('enumTipoAsientoFV', 'taClienteBancoCobroC', 4), ('enumTipoAsientoFV', 'VT_Exento', 5)
+       ('enumTipoAsientoFV', 'taClienteBancoCobroC', 4), ('enumTipoAsientoFV', 'VT_Exento', 5),
+       ('enumVerificarEDI', 'vediSinVerificar', 0), ('enumVerificarEDI', 'vediUltimoAlb', 1),
+       ('enumVerificarEDI', 'vediCantidad', 2), ('enumVerificarEDI', 'vediAcumula', 3), ('enumVerificarEDI', 'vediAmbas', 4),
+       ('opccRegimen', 'opccGananciales', 0), ('opccRegimen', 'opccSepBienes', 1), ('opccRegimen', 'opccOtros', 2)
 ON CONFLICT DO NOTHING;
 INSERT INTO xenumeratetraslation (nombenum, nombmiembro, ididioma, traduccion)
 SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001', t.texto
@@ -47,7 +52,14 @@ SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001', t.text
                ('enumTipoAsientoFV', 'taClienteSinCobro', 'Cliente sin cobro'),
                ('enumTipoAsientoFV', 'taBancoSinCobro', 'Banco sin cobro'),
                ('enumTipoAsientoFV', 'taClienteBancoCobroC', 'Cliente y banco con cobro (C)'),
-               ('enumTipoAsientoFV', 'VT_Exento', 'Exento'))
+               ('enumTipoAsientoFV', 'VT_Exento', 'Exento'),
+               ('enumVerificarEDI', 'vediSinVerificar', 'Sin verificar'),
+               ('enumVerificarEDI', 'vediUltimoAlb', 'Último albarán'),
+               ('enumVerificarEDI', 'vediCantidad', 'Total acumulado'),
+               ('enumVerificarEDI', 'vediAcumula', 'Total acumulado retrasado'),
+               ('enumVerificarEDI', 'vediAmbas', 'Ambos criterios'),
+               ('opccRegimen', 'opccGananciales', 'Gananciales'), ('opccRegimen', 'opccSepBienes', 'Separación de bienes'),
+               ('opccRegimen', 'opccOtros', 'Otros'))
        AS t (nombenum, nombmiembro, texto)
   JOIN xenumerate e ON e.nombenum = t.nombenum AND e.nombmiembro = t.nombmiembro
 ON CONFLICT DO NOTHING;
