@@ -1,7 +1,7 @@
 ' 073 Financiero, as the journal's screens reach it: the extract of the accounts (LEXTRAC, printed from the
 ' journal CIDIARIO through its dialog frmExtracto: sp_RptExtractoDiarioContable), and the automatic
-' reconciliation (MNTOCONBAN) of the seeded charge of a collection returned out of a remittance
-' (db/app/seed/56_073_CSB43Devoluciones.sql: vCSB43CobrosDevolucionesRemesas).
+' reconciliation (MNTOCONBAN) of the seeded charge of a collection returned out of a remittance and of a
+' remittance's credit (db/app/seed/56_073_CSB43Devoluciones.sql: vCSB43CobrosDevolucionesRemesas, vCSB43CobrosRemesas).
 <TestFixture()> Public Class Registro073Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -44,6 +44,18 @@
 
     ' The pending charge 230003 (75.50) is the return of the collection 230001 of remittance 230001.
     <Test()> Public Sub LaConciliacionAutomaticaLigaLaDevolucionASuCobroYSuRemesa()
+        Dim m As DataRow = Conciliar(230003)
+        Assert.AreEqual({230001, 230001, True}, {m("IDCobro"), m("IDRemesa"), m("Procesado")})
+    End Sub
+
+    ' The pending credit 230004 (200.25) is the sum of remittance 230002's collections (vCSB43CobrosRemesas).
+    <Test()> Public Sub LaConciliacionAutomaticaLigaElAbonoASuRemesa()
+        Dim m As DataRow = Conciliar(230004)
+        Assert.AreEqual({230002, True}, {m("IDRemesa"), m("Procesado")})
+    End Sub
+
+    ' MNTOCONBAN on the seeded statement, the movement checked, "Conciliación Automática"; the movement as saved, then put back.
+    Private Function Conciliar(ByVal id As Integer) As DataRow
         Dim ht As New Hashtable
         ht("IDBanco") = "2300"
         ht("IDOficina") = "0001"
@@ -55,18 +67,17 @@
         Dim movimientos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridMovimientos")
         Dim bo As New CSB43Movimientos
         Try
-            movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", "230003")
+            movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", CStr(id))
             movimientos.CheckRecord(movimientos.Row)
             CollectionAssert.AreEqual({"Proceso Completado."}, Pantallas.Accion(form, "Conciliación Automática", Function(f, t) DialogResult.OK))
-            Dim m As DataRow = bo.SelOnPrimaryKey(230003).Rows(0)
-            Assert.AreEqual({230001, 230001, True}, {m("IDCobro"), m("IDRemesa"), m("Procesado")})
+            Return bo.SelOnPrimaryKey(id).Rows(0)
         Finally
-            Dim dt As DataTable = bo.SelOnPrimaryKey(230003)
+            Dim dt As DataTable = bo.SelOnPrimaryKey(id)
             dt.Rows(0)("Procesado") = False
             dt.Rows(0)("IDCobro") = DBNull.Value
             dt.Rows(0)("IDRemesa") = DBNull.Value
             bo.Update(dt)
         End Try
-    End Sub
+    End Function
 
 End Class

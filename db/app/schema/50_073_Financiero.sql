@@ -632,3 +632,11 @@ SELECT c."IDCobro" AS "IDDocumento", c."IDCobro", r."IDRemesa" AS "NRemesa", r."
        c."FechaVencimiento", c."ImpVencimientoA"
   FROM "tbCobro" c JOIN "tbRemesa" r ON r."IDRemesa" = c."IDRemesa"
  WHERE c."Situacion" = 3;
+
+-- The collections of the remittances with their remittance's kind (TipoRemesa, the negotiation
+-- type the reconciliation screen shows): CSB43Cabecera's automatic reconciliation sums the unposted,
+-- unsettled ones (Liquidado: collected or settled) of a remittance to link it to a bank credit.
+CREATE OR REPLACE VIEW "vCSB43CobrosRemesas" AS
+SELECT c."IDCobro", c."IDRemesa", c."IDBancoPropio", c."FechaVencimiento", c."ImpVencimientoA", c."Contabilizado",
+       c."Situacion" IN (1, 9) AS "Liquidado", r."TipoRemesa" AS "IDTipoNegociacion"
+  FROM "tbCobro" c JOIN "tbRemesa" r ON r."IDRemesa" = c."IDRemesa";

@@ -12,3 +12,17 @@ INSERT INTO tbcsb43movimientos (idmovimiento, idcsb43, linea, fechaoperacion, fe
                                 descripcion, idejerciciooperacion, idejerciciovalor, procesado, codigosaldo)
 VALUES (230003, 230001, 3, '2024-01-25', '2024-01-25', '06', 'D', 75.5, 'Devolución de recibo', 'DIA24', 'DIA24', false, 1)
 ON CONFLICT DO NOTHING;
+-- The credit of remittance 230002 (two pending collections, 120 and 80.25), movement 230004 (2024-01-28,
+-- pending), which the automatic reconciliation links to the remittance (vCSB43CobrosRemesas).
+INSERT INTO tbremesa (idremesa, fecharemesa, idbancopropio, tiporemesa, contabilizado)
+VALUES (230002, '2024-01-12', 'DIABAN', 0, 1)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbcobro (idcobro, nfactura, idremesa, idbancopropio, idmoneda, fechavencimiento, impvencimiento, impvencimientoa,
+                     impvencimientob, situacion, contabilizado)
+VALUES (230002, 'DIAREM-1', 230002, 'DIABAN', 'EUR', '2024-01-28', 120, 120, 120, 0, 0),
+       (230003, 'DIAREM-2', 230002, 'DIABAN', 'EUR', '2024-01-28', 80.25, 80.25, 80.25, 0, 0)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbcsb43movimientos (idmovimiento, idcsb43, linea, fechaoperacion, fechavalor, conceptocomun, dh, importe,
+                                descripcion, idejerciciooperacion, idejerciciovalor, procesado, codigosaldo)
+VALUES (230004, 230001, 4, '2024-01-28', '2024-01-28', '02', 'H', 200.25, 'Abono de remesa', 'DIA24', 'DIA24', false, 2)
+ON CONFLICT DO NOTHING;
