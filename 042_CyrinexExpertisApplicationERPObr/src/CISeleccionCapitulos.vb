@@ -16,8 +16,9 @@ Partial Public Class CISeleccionCapitulos
     End Sub
 
     Private Sub CISeleccionCapitulos_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
-        ' Only the budget's chapters: the works whose line type is a chapter.
-        e.Filter.Add(New NumberFilterItem("IDPresup", CType(Me.Params, Hashtable).Item("IDPresup")))
+        ' Only the budget's chapters (opened from its program row alone, every budget's): the works
+        ' whose line type is a chapter.
+        If TypeOf Me.Params Is Hashtable Then e.Filter.Add(New NumberFilterItem("IDPresup", CType(Me.Params, Hashtable).Item("IDPresup")))
         e.Filter.Add(New NumberFilterItem("TipoLinea", enumTipoLineaTrabajo.Capitulo))
     End Sub
 
@@ -26,7 +27,7 @@ Partial Public Class CISeleccionCapitulos
         If Me.CheckedRecordsCount = 0 Then
             e.Cancel = True
         Else
-            e.Filter.Add(New NumberFilterItem("IDPresup", CType(Me.Params, Hashtable).Item("IDPresup")))
+            If TypeOf Me.Params Is Hashtable Then e.Filter.Add(New NumberFilterItem("IDPresup", CType(Me.Params, Hashtable).Item("IDPresup")))
             e.Filter.Add(New InListFilterItem("IDTrabajoPresup", (From r As DataRow In Me.CheckedRecords Select r("IDTrabajoPresup")).ToArray, FilterType.Numeric))
         End If
     End Sub
