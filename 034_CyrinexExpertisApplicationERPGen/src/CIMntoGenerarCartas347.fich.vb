@@ -13,7 +13,7 @@ Partial Class CIMntoGenerarCartas347
         d.IDTipoFichero = CStr(Me.AdvIDTipoFichero.Value)
         d.Año = CInt(Me.cboAnioDeclaracion.Value)
         d.AñoDeclaracionIVA = d.Año
-        d.PeriodoDeclaracion = enumFichPeriodoDeclaracion.Anual
+        d.PeriodoDeclaracion = enumFichPeriodoDeclaracion.IVAAnual
         Dim cartas As Business.Ficheros.General.DataGenerarCartas = ExpertisApp.ExecuteTask(Of FicherosModeloDetalle.EstFinalDataFile, Business.Ficheros.General.DataGenerarCartas)(AddressOf Business.Ficheros.General.GenerarCartas347, d)
         If cartas IsNot Nothing Then
             MDtClientes = cartas.dtClientes
