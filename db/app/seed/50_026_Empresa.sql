@@ -54,3 +54,7 @@ INSERT INTO tbcrmoperarioobjetivo (idoperario, fecha, importeobjetivo) VALUES
 INSERT INTO tbempresagraficorecurso (idgrafico, descgrafico, graficoxml) VALUES (260501, 'Planta baja', NULL);
 INSERT INTO tbempresaactividadrecurso (idactividadrecurso, idactividad, idrecurso, descrecurso, numpersonas) VALUES
     (260601, 260201, 'SALA1', 'Sala de reuniones 1', 4);
+-- The activities' mail account (CIEMPAVANZADAS' "Envío masivo de mails"): a local port nothing
+-- listens on, so every send fails and the list of the mails not sent (RPTERRMAIL) is offered.
+INSERT INTO tbmaestrocorreos (idcorreo, entidad, smtpserver, portserver, usessl, correo, username)
+VALUES (26001, 'EmpresaActividad', 'localhost', 9, false, 'crm@empresa.local', '');
