@@ -1,5 +1,5 @@
 ' 026 Empresa: CIEMPRESAS' "Generar Etiquetas" prints the ticked accounts' address labels from the
-' sheet's position picked in its dialog (issue 46).
+' sheet's position picked in its dialog; CIEMPAVANZADAS' mass mail lists the mails not sent (issue 46).
 <TestFixture()> Public Class Informes026Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -25,6 +25,25 @@
         ' Position 1 leaves the sheet's first label blank.
         Assert.IsTrue(CBool(etiquetas.Rows(0)("Vacio")))
         Assert.AreEqual(empresa, etiquetas.Rows(1)("IDEmpresa"))
+    End Sub
+
+    ''' <summary>The activities' seeded account points at a port nothing listens on: the send fails.</summary>
+    <Test()> Public Sub EnvioMasivoFallidoImprimeLosCorreosNoEnviados()
+        Dim form As CIMntoBase = DirectCast(Ayudas.Abrir("CIEMPAVANZADAS"), CIMntoBase)
+        Dim tab As Janus.Windows.UI.Tab.UITab = Ayudas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "TabDatos")
+        tab.SelectedTab = tab.TabPages("Actividades")
+        Ayudas.Control(Of AdvSearch)(form, "AdvIDEmpresa").Value = "EMP260001"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Control(Of Grid)(form, "GridActividades").CheckRecord(0)
+        Ayudas.Responder(Sub() Ayudas.Accion(form, "Envío masivo de mails", Function(t) DialogResult.Yes), Function(t) DialogResult.Yes,
+                         Sub(f)
+                             If f.GetType().Name = "frmSendMail" OrElse f.GetType().Name = "FrmPassword" OrElse f.GetType().Name = "frmMostrarErrores" OrElse f.GetType().Name = "PromptUserDialog" Then
+                                 f.DialogResult = DialogResult.OK
+                                 f.Close()
+                             End If
+                         End Sub)
+        Dim errores As DataTable = Ayudas.Informe()
+        Assert.AreEqual("elena.martin@talleresnorte.example", errores.Rows(0)("Mail"))
     End Sub
 
 End Class
