@@ -34,7 +34,11 @@
         tab.SelectedTab = tab.TabPages("Actividades")
         Ayudas.Control(Of AdvSearch)(form, "AdvIDEmpresa").Value = "EMP260001"
         Ayudas.SinMensajes(Sub() form.Execute())
-        Ayudas.Control(Of Grid)(form, "GridActividades").CheckRecord(0)
+        ' The seeded visit only: other tests add activities to this company.
+        Dim g As Grid = Ayudas.Control(Of Grid)(form, "GridActividades")
+        For i As Integer = 0 To g.RowCount - 1
+            If CInt(DirectCast(g.GetRow(i).DataRow, DataRowView)("IDActividad")) = 260201 Then g.CheckRecord(i)
+        Next
         Ayudas.Responder(Sub() Ayudas.Accion(form, "Envío masivo de mails", Function(t) DialogResult.Yes), Function(t) DialogResult.Yes,
                          Sub(f)
                              If f.GetType().Name = "frmSendMail" OrElse f.GetType().Name = "FrmPassword" OrElse f.GetType().Name = "frmMostrarErrores" OrElse f.GetType().Name = "PromptUserDialog" Then
