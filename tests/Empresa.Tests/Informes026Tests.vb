@@ -39,7 +39,10 @@
         For i As Integer = 0 To g.RowCount - 1
             If CInt(DirectCast(g.GetRow(i).DataRow, DataRowView)("IDActividad")) = 260201 Then g.CheckRecord(i)
         Next
-        Ayudas.Responder(Sub() Ayudas.Accion(form, "Envío masivo de mails", Function(t) DialogResult.Yes), Function(t) DialogResult.Yes,
+        ' One responder for all its windows: the messages are answered Yes, the mail, password, errors and
+        ' print dialogs accepted, and the progress window left to close itself.
+        Dim envio As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Envío masivo de mails")
+        Ayudas.Responder(Sub() envio.ActionSub.Invoke(), Function(t) DialogResult.Yes,
                          Sub(f)
                              If f.GetType().Name = "frmSendMail" OrElse f.GetType().Name = "FrmPassword" OrElse f.GetType().Name = "frmMostrarErrores" OrElse f.GetType().Name = "PromptUserDialog" Then
                                  f.DialogResult = DialogResult.OK
