@@ -19,8 +19,8 @@
         Ayudas.SinMensajes(Sub() form.Execute())
         Dim empresa As String = CStr(DirectCast(form.Grid.GetRow(0).DataRow, DataRowView)("IDEmpresa"))
         form.CheckRecord(0)
-        Ayudas.Responder(Sub() Ayudas.Accion(form, "Generar Etiquetas", Function(t) DialogResult.OK), Function(t) DialogResult.OK,
-                         Sub(f) Ayudas.Control(Of System.Windows.Forms.Button)(f, "Posicion1").PerformClick())
+        Ayudas.Accion(form, "Generar Etiquetas", Function(t) DialogResult.OK,
+                      Sub(f) Ayudas.Control(Of System.Windows.Forms.Button)(f, "Posicion1").PerformClick())
         Dim etiquetas As DataTable = Ayudas.Informe()
         ' Position 1 leaves the sheet's first label blank.
         Assert.IsTrue(CBool(etiquetas.Rows(0)("Vacio")))
@@ -39,10 +39,9 @@
         For i As Integer = 0 To g.RowCount - 1
             If CInt(DirectCast(g.GetRow(i).DataRow, DataRowView)("IDActividad")) = 260201 Then g.CheckRecord(i)
         Next
-        ' One responder for all its windows: the messages are answered Yes, the mail, password, errors and
-        ' print dialogs accepted, and the progress window left to close itself.
-        Dim envio As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Envío masivo de mails")
-        Ayudas.Responder(Sub() envio.ActionSub.Invoke(), Function(t) DialogResult.Yes,
+        ' The messages are answered Yes, the mail, password, errors and print dialogs accepted, and the
+        ' progress window left to close itself.
+        Ayudas.Accion(form, "Envío masivo de mails", Function(t) DialogResult.Yes,
                          Sub(f)
                              If f.GetType().Name = "frmSendMail" OrElse f.GetType().Name = "FrmPassword" OrElse f.GetType().Name = "frmMostrarErrores" OrElse f.GetType().Name = "PromptUserDialog" Then
                                  f.DialogResult = DialogResult.OK

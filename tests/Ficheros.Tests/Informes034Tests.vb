@@ -25,7 +25,7 @@
         For i As Integer = 0 To g.RowCount - 1
             If CStr(DirectCast(g.GetRow(i).DataRow, DataRowView)("NifDeclarado")) = "B12345678" Then g.CheckRecord(i)
         Next
-        Ayudas.Responder(Sub() Ayudas.Accion(form, "Enviar Carta 347 por E-Mail", Function(t) DialogResult.OK), Function(t) DialogResult.OK,
+        Ayudas.Accion(form, "Enviar Carta 347 por E-Mail", Function(t) DialogResult.OK,
                          Sub(f)
                              f.DialogResult = If(f.GetType().Name = "frmSendMail", DialogResult.OK, DialogResult.Cancel)
                              f.Close()

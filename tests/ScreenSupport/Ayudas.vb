@@ -114,10 +114,10 @@ Public NotInheritable Class Ayudas
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs a form action by its name, answering its dialogs; the texts they showed.</summary>
-    Public Shared Function Accion(ByVal form As FormBase, ByVal nombre As String, ByVal respuesta As Func(Of String, DialogResult)) As List(Of String)
+    ''' <summary>Runs a form action by its name, answering its dialogs (the program's own ones worked by <paramref name="dialogo"/>, as Responder does); the texts they showed.</summary>
+    Public Shared Function Accion(ByVal form As FormBase, ByVal nombre As String, ByVal respuesta As Func(Of String, DialogResult), Optional ByVal dialogo As System.Action(Of Form) = Nothing) As List(Of String)
         Dim a As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = nombre)
-        Return Responder(Sub() a.ActionSub.Invoke(), respuesta)
+        Return Responder(Sub() a.ActionSub.Invoke(), respuesta, dialogo)
     End Function
 
     ''' <summary>
