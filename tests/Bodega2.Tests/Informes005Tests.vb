@@ -4,8 +4,7 @@
 Partial Public Class BodegaMaestrosTests
 
     Private Shared Function Seleccion() As String
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CStr(CallByName(CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get), "RecordSelectionFormula", CallType.Get))
+        Return Ayudas.Documento().RecordSelectionFormula
     End Function
 
     <Test()> Public Sub InformeEntradasDeUvaConLasFechasDeLaConsulta()
@@ -13,8 +12,7 @@ Partial Public Class BodegaMaestrosTests
         Try
             Ayudas.Valor(form, "FwiFechaD", #9/1/2025#)
             Ayudas.Imprimir(form, "ENTUVAGEN")
-            Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-            Dim documento As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+            Dim documento As Object = Ayudas.Documento()
             StringAssert.Contains("2025", CStr(documento.DataDefinition.FormulaFields("fechadesde").Text))
             StringAssert.Contains("3000", CStr(documento.DataDefinition.FormulaFields("fechahasta").Text))
         Finally

@@ -6,8 +6,7 @@ Partial Public Class CuadernoCampoTests
         Dim form As SimpleMnto = AbrirCuaderno()
         Try
             Ayudas.Imprimir(form, "CUADEXPL")
-            Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-            Dim documento As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+            Dim documento As Object = Ayudas.Documento()
             StringAssert.Contains(CuadernoAbierto.ToString(), CStr(documento.RecordSelectionFormula).ToLower())
             StringAssert.Contains(CuadernoAbierto.ToString(), CStr(documento.Subreports("RptRegistroDeFertilizacion.rpt").RecordSelectionFormula).ToLower())
         Finally

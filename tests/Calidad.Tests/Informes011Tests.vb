@@ -17,8 +17,7 @@
 
     ''' <summary>The selection formula of the report the viewer shows last, checked to be this one.</summary>
     Private Shared Function Seleccion(ByVal [alias] As String) As String
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Dim doc As Object = Ayudas.Documento()
         Assert.AreEqual([alias], doc.Name)
         Return doc.RecordSelectionFormula
     End Function

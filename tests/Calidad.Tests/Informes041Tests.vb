@@ -11,18 +11,13 @@
     End Sub
 
     ''' <summary>The report document the viewer shows (its selection and formulas).</summary>
-    Private Shared Function Documento() As Object
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
-    End Function
-
     ''' <summary>The order's sheet: the order selected, its currency's formula in the sheet and its subreports.</summary>
     <Test()> Public Sub OrdenDeTrabajoImprimeSuHojaEnSuMoneda()
         Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MNTOOT"), SimpleMnto)
         Try
             form.NavigateToPrimaryKey(New Object() {410001})
             Assert.IsEmpty(Ayudas.Imprimir(form, "LSTMNTOOT"))
-            Dim d As Object = Documento()
+            Dim d As Object = Ayudas.Documento()
             Assert.AreEqual("({LSTMNTOOT.IDOT} =  410001)", d.RecordSelectionFormula)
             Assert.AreEqual("'True'", d.DataDefinition.FormulaFields("MonedaOT").Text)
             Assert.AreEqual("'True'", d.Subreports("Gastos").DataDefinition.FormulaFields("MonedaOT").Text)
@@ -38,7 +33,7 @@
             form.Execute()
             Ayudas.Marcar(form, "NROT", "OT000410")
             CollectionAssert.AreEqual(New String() {"Opciones del informe"}, Ayudas.Imprimir(form, "LSTMNTOOT"))
-            Assert.AreEqual("({LSTMNTOOT.IDOT} in [ 410001])", Documento().RecordSelectionFormula)
+            Assert.AreEqual("({LSTMNTOOT.IDOT} in [ 410001])", Ayudas.Documento().RecordSelectionFormula)
         Finally
             Ayudas.Cerrar()
         End Try
@@ -55,7 +50,7 @@
             form.Execute()
             Assert.IsEmpty(Ayudas.Imprimir(form, [alias]))
             Assert.AreEqual(filas, Ayudas.Informe().Rows.Count)
-            Assert.AreEqual(CStr(New Date(2000, 1, 1)).Quoted(), Documento().DataDefinition.FormulaFields("FechaDesde").Text)
+            Assert.AreEqual(CStr(New Date(2000, 1, 1)).Quoted(), Ayudas.Documento().DataDefinition.FormulaFields("FechaDesde").Text)
         Finally
             Ayudas.Cerrar()
         End Try

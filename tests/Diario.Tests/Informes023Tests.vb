@@ -24,8 +24,7 @@
         Dim filas As Integer = DirectCast(form.Grid.DataSource, DataTable).Rows.Count
         Assert.Greater(filas, 0)
         Assert.AreEqual(filas, Ayudas.Informe().Rows.Count)
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Dim doc As Object = Ayudas.Documento()
         StringAssert.Contains("DIA24", doc.DataDefinition.FormulaFields("IDEjercicio").Text)
         StringAssert.Contains("572000001", doc.DataDefinition.FormulaFields("IDCContable").Text)
     End Sub

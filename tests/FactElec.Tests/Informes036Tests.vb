@@ -20,8 +20,7 @@
         CollectionAssert.AreEqual({"No se han seleccionado registros."}, Ayudas.Imprimir(form, "BDGDAAALL"))
         form.Grid.CheckRecord(Ayudas.Fila(form.Grid, "NFactura", "FV036-1"))
         Assert.IsEmpty(Ayudas.Imprimir(form, "BDGDAAALL"))
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Dim doc As Object = Ayudas.Documento()
         Assert.AreEqual("BDGMODELO501", doc.Name)
         StringAssert.Contains("e7100000-0000-0000-0000-000000036501", doc.RecordSelectionFormula.ToLower())
     End Sub

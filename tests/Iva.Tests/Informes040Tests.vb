@@ -22,8 +22,7 @@
         Dim textos As List(Of String) = Ayudas.Responder(Sub() cmd.PerformClick(), Function(t) DialogResult.OK,
                                                          Sub(f) Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmdAceptar").PerformClick())
         Assert.IsEmpty(textos)
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Dim doc As Object = Ayudas.Documento()
         Assert.AreEqual("IVACLT", doc.Name)
         Assert.IsNotEmpty(doc.DataDefinition.FormulaFields("Titulo").Text)
         Assert.IsNotEmpty(doc.RecordSelectionFormula)

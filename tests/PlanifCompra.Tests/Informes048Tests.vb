@@ -15,8 +15,7 @@ Partial Public Class PlanifCompraPantallasTests
             Pantallas.SinMensajes(Sub() form.Execute())
             Assert.IsEmpty(Ayudas.Imprimir(form, "RPTPCAGRUP"))
             Assert.AreEqual(40, CDbl(Ayudas.Informe().Select("IDArticulo = 'P048-ART'").Single()("Comprar")))
-            Dim visor As System.Windows.Forms.Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-            Dim d As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+            Dim d As Object = Ayudas.Documento()
             Assert.AreEqual("'Artículo'", d.DataDefinition.FormulaFields("TipoAgrupacion").Text)
         Finally
             Ayudas.Cerrar()

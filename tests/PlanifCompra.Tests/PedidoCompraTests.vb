@@ -112,10 +112,7 @@
             Dim cmd As Janus.Windows.UI.CommandBars.UICommand = print.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().First(Function(c) c.Text = "Pedido de compra")
             Pantallas.Responder(Sub() cmd.PerformClick())
 
-            Dim visor As System.Windows.Forms.Form = ShellSession.Shell.MdiChildren.LastOrDefault(Function(f) f.GetType().FullName = "Cyrinex.Expertis.Engine.UI.ReportViewer")
-            Assert.IsNotNull(visor, "no report viewer open")
-            Dim gestor As Object = visor.GetType().GetField("mReportManager", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(visor)
-            Dim documento As CrystalDecisions.CrystalReports.Engine.ReportDocument = DirectCast(CallByName(gestor, "ReportSource", CallType.Get), CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            Dim documento As CrystalDecisions.CrystalReports.Engine.ReportDocument = Ayudas.Documento()
             ' A report of the current record: the order's report, selected by the order's key.
             StringAssert.EndsWith("LPED.rpt", documento.FileName)
             StringAssert.Contains("IDPedido", documento.RecordSelectionFormula)

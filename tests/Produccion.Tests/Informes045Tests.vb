@@ -14,11 +14,6 @@ Imports System.Windows.Forms
     End Sub
 
     ''' <summary>The report document the viewer shows (its selection and formulas).</summary>
-    Private Shared Function Documento() As Object
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
-    End Function
-
     ''' <summary>The query opened with its dates (the OEE's asks for them on opening) and run.</summary>
     Private Shared Function Consulta(ByVal [alias] As String) As CIMnto
         Dim form As CIMnto = Nothing
@@ -35,7 +30,7 @@ Imports System.Windows.Forms
         Try
             Assert.IsEmpty(Ayudas.Imprimir(form, "CALCOEE"))
             CollectionAssert.Contains(Ayudas.Informe().Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDCentro"))).ToList(), "P045C")
-            Assert.AreEqual(CStr(New Date(2030, 1, 1)).Quoted(), Documento().DataDefinition.FormulaFields("FechaHasta").Text)
+            Assert.AreEqual(CStr(New Date(2030, 1, 1)).Quoted(), Ayudas.Documento().DataDefinition.FormulaFields("FechaHasta").Text)
         Finally
             Ayudas.Cerrar()
         End Try
@@ -46,7 +41,7 @@ Imports System.Windows.Forms
         Dim form As CIMnto = Consulta("CISITFABCEN")
         Try
             Assert.IsEmpty(Ayudas.Imprimir(form, "CARGAMAQCENT"))
-            Dim d As Object = Documento()
+            Dim d As Object = Ayudas.Documento()
             StringAssert.Contains("{CARGAMAQCENT.FechaInicio} >= Date (2000, 1, 1)", d.RecordSelectionFormula)
             Assert.AreEqual(CStr(New Date(2000, 1, 1)).Quoted(), d.DataDefinition.FormulaFields("FwIFechaDesde").Text)
         Finally
@@ -60,7 +55,7 @@ Imports System.Windows.Forms
         Try
             form.Execute()
             Assert.IsEmpty(Ayudas.Imprimir(form, "LAOF"))
-            Assert.AreEqual("({LAOF.Estado} <>  4 and {LAOF.Estado} <>  5)", Documento().RecordSelectionFormula)
+            Assert.AreEqual("({LAOF.Estado} <>  4 and {LAOF.Estado} <>  5)", Ayudas.Documento().RecordSelectionFormula)
         Finally
             Ayudas.Cerrar()
         End Try
@@ -77,7 +72,7 @@ Imports System.Windows.Forms
             Ayudas.Escribir(form.Grid, i, "NumberofCopies", "2")
             CollectionAssert.AreEqual(New String() {"¿Desea cambiar el Estado de la OF a Lanzada?."}, Ayudas.Imprimir(form, "LHOJARUTA", Function(t As String) DialogResult.Yes))
             Assert.AreEqual(CInt(enumofEstado.ofeLanzada), CInt(bo.SelOnPrimaryKey(990450).Rows(0)("Estado")))
-            Dim proceso As String = CStr(Documento().RecordSelectionFormula).Split("'"c)(1)
+            Dim proceso As String = CStr(Ayudas.Documento().RecordSelectionFormula).Split("'"c)(1)
             Dim aux As DataTable = New DataEngine().Filter("xPrintingAuxiliarTable", New GuidFilterItem("IdProcess", New Guid(proceso)))
             ' A row a copy.
             CollectionAssert.AreEqual(New Integer() {990450, 990450}, aux.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("NumericLink"))).ToArray())
@@ -96,7 +91,7 @@ Imports System.Windows.Forms
             form.NavigateToPrimaryKey(New Object() {990450})
             Dim a As Action = Ayudas.Control(Of Grid)(form, "grxOperaciones").Actions.OfType(Of Action)().First(Function(x) x.ActionName = "Informe de Control de Inicio de Serie")
             Ayudas.SinMensajes(Sub() a.ActionSub.Invoke())
-            Assert.AreEqual("({OFCTRLISERIE.IDOrden} =  990450)", Documento().RecordSelectionFormula)
+            Assert.AreEqual("({OFCTRLISERIE.IDOrden} =  990450)", Ayudas.Documento().RecordSelectionFormula)
         Finally
             Ayudas.Cerrar()
         End Try

@@ -16,8 +16,7 @@ Partial Public Class PlanifProduccionPantallasTests
             Pantallas.Accion(form, "Agrupar Artículo", Function(f, texto) System.Windows.Forms.DialogResult.OK)
             Assert.IsEmpty(Ayudas.Imprimir(form, "RPTPPAGRUP"))
             CollectionAssert.Contains(Ayudas.Informe().Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDArticulo"))).ToList(), "P50-MESA")
-            Dim visor As System.Windows.Forms.Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-            Dim d As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+            Dim d As Object = Ayudas.Documento()
             Assert.AreEqual("'Artículo'", d.DataDefinition.FormulaFields("TipoAgrupacion").Text)
         Finally
             Ayudas.Cerrar()

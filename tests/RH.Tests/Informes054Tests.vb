@@ -26,8 +26,7 @@
         grid = form.Grid
         Assert.Greater(grid.RowCount, 0)
         Ayudas.SinMensajes(Sub() Ayudas.Imprimir(form, [alias]).ForEach(Sub(t) Assert.Fail(t)))
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Return Ayudas.Documento()
     End Function
 
     Private Shared Function Formula(ByVal documento As Object, ByVal nombre As String) As String

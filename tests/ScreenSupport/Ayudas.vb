@@ -125,12 +125,15 @@ Public NotInheritable Class Ayudas
     ''' report stand-in's document's tables): its first table.
     ''' </summary>
     Public Shared Function Informe() As DataTable
+        Return DirectCast(Documento().Database.Tables(0).DataSource, DataSet).Tables(0)
+    End Function
+
+    ''' <summary>The document of the report last shown in the Shell's report viewer.</summary>
+    Public Shared Function Documento() As CrystalDecisions.CrystalReports.Engine.ReportDocument
         ' The viewer is a Friend class of the engine: it is found by its type name and read by its fields.
         Dim visor As Form = ShellSession.Shell.MdiChildren.LastOrDefault(Function(f) f.GetType().FullName = "Cyrinex.Expertis.Engine.UI.ReportViewer")
         Assert.IsNotNull(visor, "no report viewer open")
-        Dim gestor As Object = Campo(Of Object)(visor, "mReportManager")
-        Dim documento As CrystalDecisions.CrystalReports.Engine.ReportDocument = DirectCast(CallByName(gestor, "ReportSource", CallType.Get), CrystalDecisions.CrystalReports.Engine.ReportDocument)
-        Return DirectCast(documento.Database.Tables(0).DataSource, DataSet).Tables(0)
+        Return DirectCast(CallByName(Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get), CrystalDecisions.CrystalReports.Engine.ReportDocument)
     End Function
 
     ''' <summary>

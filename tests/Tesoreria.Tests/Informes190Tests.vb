@@ -19,8 +19,7 @@
     Private Shared Function Imprimir(ByVal form As System.Windows.Forms.Form, ByVal [alias] As String) As Object
         Dim textos As List(Of String) = Ayudas.Imprimir(form, [alias])
         Assert.IsEmpty(textos, String.Join(" | ", textos))
-        Dim visor As System.Windows.Forms.Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Return Ayudas.Documento()
     End Function
 
     <Test()> Public Sub LaCartaDeAuditoriaLlevaElClienteElAuditorYLaDeudaDeLaPantalla()

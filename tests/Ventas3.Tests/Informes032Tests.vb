@@ -18,8 +18,7 @@
         Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {320001}))
         ' The export dialog it asks through is accepted as it comes.
         Ayudas.Imprimir(form, "FACTCERTDES")
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Dim doc As Object = CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Dim doc As Object = Ayudas.Documento()
         Assert.AreEqual("FACTCERTDES", doc.Name)
         StringAssert.Contains("320001", doc.RecordSelectionFormula)
     End Sub

@@ -36,8 +36,7 @@
                 CallByName(Ayudas.Control(Of System.Windows.Forms.Control)(f, "cmdAceptar"), "PerformClick", CallType.Method)
             End Sub)
         Assert.IsEmpty(textos, String.Join(" | ", textos))
-        Dim visor As System.Windows.Forms.Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
+        Return Ayudas.Documento()
     End Function
 
     Private Shared Function Formula(ByVal documento As Object, ByVal nombre As String) As String

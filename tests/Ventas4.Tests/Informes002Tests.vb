@@ -19,11 +19,6 @@
         Return ShellSession.Shell.MdiChildren.Count(Function(f) f.GetType().Name = "ReportViewer")
     End Function
 
-    Private Shared Function Documento() As Object
-        Dim visor As Form = ShellSession.Shell.MdiChildren.Last(Function(f) f.GetType().Name = "ReportViewer")
-        Return CallByName(Ayudas.Campo(Of Object)(visor, "mReportManager"), "ReportSource", CallType.Get)
-    End Function
-
     Private Shared Function Albaran() As SimpleMnto
         Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MALB"), SimpleMnto)
         Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {990021}))
@@ -38,7 +33,7 @@
         Assert.AreEqual(antes, Visores())
         Ayudas.Valor(form, "AdvTipoAlbaran", "V002S")
         Ayudas.Imprimir(form, "ALBSERVAL")
-        StringAssert.Contains("990021", CStr(Documento().RecordSelectionFormula))
+        StringAssert.Contains("990021", CStr(Ayudas.Documento().RecordSelectionFormula))
     End Sub
 
     ''' <summary>The certificate of a customer without one is refused with its message; with it ticked, it prints the note.</summary>
@@ -47,7 +42,7 @@
         CollectionAssert.AreEqual({"El cliente no tiene certificado de calidad"}, Ayudas.Imprimir(form, "VRPTCERTIFICADOCALIDAD"))
         CallByName(form.Controls.Find("ChkCertificadoCalidad", True)(0), "Checked", CallType.Let, True)
         Ayudas.Imprimir(form, "VRPTCERTIFICADOCALIDAD")
-        StringAssert.Contains("990021", CStr(Documento().RecordSelectionFormula))
+        StringAssert.Contains("990021", CStr(Ayudas.Documento().RecordSelectionFormula))
     End Sub
 
     Private Shared Sub Sql(ByVal texto As String)
