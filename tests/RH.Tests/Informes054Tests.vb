@@ -29,21 +29,13 @@
         Return Ayudas.Documento()
     End Function
 
-    Private Shared Function Formula(ByVal documento As Object, ByVal nombre As String) As String
-        Return CStr(documento.DataDefinition.FormulaFields(nombre).Text)
-    End Function
-
-    Private Shared Function Filas(ByVal documento As Object) As Integer
-        Return CInt(documento.Database.Tables(0).DataSource.Tables(0).Rows.Count)
-    End Function
-
     ''' <summary>The month's hires: the report is told the year, the month and that it lists hires.</summary>
     <Test()> Public Sub LasAltasDelMesDicenAlInformeElAñoElMesYElTipo()
         Contrato(Trabajador(), Today)
         Dim grid As Janus.Windows.GridEX.GridEX = Nothing
         Dim d As Object = Imprimir("CIALTASBAJASMENSUALES", "RHALTABAJAMENS", grid)
-        Assert.AreEqual("'" & Today.Year & "'", Formula(d, "pAñoSeleccion"))
-        Assert.AreEqual("'A'", Formula(d, "pTipoListado"))
+        Assert.AreEqual("'" & Today.Year & "'", Ayudas.Formula(d, "pAñoSeleccion"))
+        Assert.AreEqual("'A'", Ayudas.Formula(d, "pTipoListado"))
         StringAssert.Contains("FechaIngreso", CStr(d.RecordSelectionFormula))
     End Sub
 
@@ -52,14 +44,14 @@
         Contrato(Trabajador(), Today.AddDays(-30))
         Dim grid As Janus.Windows.GridEX.GridEX = Nothing
         Dim d As Object = Imprimir("CIANTIGUEDAD", "RHANTIGUEDAD", grid)
-        Assert.AreEqual(grid.RowCount, Filas(d))
-        StringAssert.StartsWith("'", Formula(d, "pFechaFinSeleccion"))
+        Assert.AreEqual(grid.RowCount, Ayudas.Informe().Rows.Count)
+        StringAssert.StartsWith("'", Ayudas.Formula(d, "pFechaFinSeleccion"))
     End Sub
 
     <Test()> Public Sub LasBajasITDicenAlInformeElAño()
         Baja(Trabajador(), Today)
         Dim grid As Janus.Windows.GridEX.GridEX = Nothing
-        Assert.AreEqual("'" & Today.Year & "'", Formula(Imprimir("CIBAJASIT", "RHBAJASIT", grid), "AñoSeleccion"))
+        Assert.AreEqual("'" & Today.Year & "'", Ayudas.Formula(Imprimir("CIBAJASIT", "RHBAJASIT", grid), "AñoSeleccion"))
     End Sub
 
     ''' <summary>The pending reports are the rows the screen sifted (leaves with their last report over 15 days old).</summary>
@@ -67,14 +59,14 @@
         Baja(Trabajador(), Today.AddDays(-40))
         Dim grid As Janus.Windows.GridEX.GridEX = Nothing
         Dim d As Object = Imprimir("CIPARTESPENDIENTES", "RHPARTESPEND", grid)
-        Assert.AreEqual(grid.RowCount, Filas(d))
-        Assert.AreEqual("'" & Today.ToShortDateString() & "'", Formula(d, "AñoSeleccion"))
+        Assert.AreEqual(grid.RowCount, Ayudas.Informe().Rows.Count)
+        Assert.AreEqual("'" & Today.ToShortDateString() & "'", Ayudas.Formula(d, "AñoSeleccion"))
     End Sub
 
     <Test()> Public Sub LasSustitucionesITDicenAlInformeElAño()
         Contrato(Trabajador(), Today, "Sustitucion", True, "IDSustitucion", "IT", "IDOperarioSustituye", Trabajador())
         Dim grid As Janus.Windows.GridEX.GridEX = Nothing
-        Assert.AreEqual("'" & Today.Year & "'", Formula(Imprimir("CISUSTITUCIONESIT", "RHSUSTITUCIONIT", grid), "AñoSeleccion"))
+        Assert.AreEqual("'" & Today.Year & "'", Ayudas.Formula(Imprimir("CISUSTITUCIONESIT", "RHSUSTITUCIONIT", grid), "AñoSeleccion"))
     End Sub
 
 End Class

@@ -147,6 +147,38 @@ Public NotInheritable Class Ayudas
         Return Responder(Sub() cmd.PerformClick(), If(respuesta, Function(texto As String) DialogResult.OK))
     End Function
 
+    ''' <summary>
+    ''' Opens the statistics screen (with its first report type chosen where a combo is named), runs its
+    ''' query and prints the report from its print command, choosing the first two groupings where the
+    ''' grouping dialog (frmSelAgrupacion of 142 and 215) asks; the report document the viewer got.
+    ''' </summary>
+    Public Shared Function ImprimirEstadistica(ByVal programa As String, ByVal [alias] As String, Optional ByVal tipo As String = Nothing, Optional ByVal antes As Action(Of Form) = Nothing, Optional ByVal despues As Action(Of CIMnto) = Nothing) As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim form As Form = Nothing
+        Responder(Sub() form = ShellSession.OpenProgram(programa), DialogResult.OK)
+        If tipo IsNot Nothing Then CallByName(Control(Of System.Windows.Forms.Control)(form, tipo), "SelectedIndex", CallType.Let, 0)
+        If antes IsNot Nothing Then antes(form)
+        SinMensajes(Sub() DirectCast(form, CIMnto).Execute())
+        If despues IsNot Nothing Then despues(DirectCast(form, CIMnto))
+        Dim textos As List(Of String) = Responder(Sub() Imprimir(form, [alias]), Function(t As String) DialogResult.OK,
+            Sub(f As Form)
+                If f.GetType().Name <> "frmSelAgrupacion" Then
+                    f.DialogResult = DialogResult.OK
+                    f.Close()
+                    Return
+                End If
+                CallByName(Control(Of System.Windows.Forms.Control)(f, "cboAgrupacion1"), "SelectedIndex", CallType.Let, 0)
+                CallByName(Control(Of System.Windows.Forms.Control)(f, "cboAgrupacion2"), "SelectedIndex", CallType.Let, 1)
+                CallByName(Control(Of System.Windows.Forms.Control)(f, "cmdAceptar"), "PerformClick", CallType.Method)
+            End Sub)
+        Assert.IsEmpty(textos, String.Join(" | ", textos))
+        Return Documento()
+    End Function
+
+    ''' <summary>The text of the report document's formula.</summary>
+    Public Shared Function Formula(ByVal documento As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal nombre As String) As String
+        Return documento.DataDefinition.FormulaFields(nombre).Text
+    End Function
+
     ''' <summary>Closes the programs open in the Shell, dropping what a failed step left unsaved.</summary>
     Public Shared Sub Cerrar()
         Responder(Sub() ShellSession.CloseForms(),
