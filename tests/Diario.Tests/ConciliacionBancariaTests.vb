@@ -15,15 +15,30 @@
         Pantallas.Cerrar()
     End Sub
 
-    <Test()> Public Sub ElMovimientoElegidoMuestraConQueEstaConciliado()
+    ''' <summary>MNTOCONBAN on the seeded statement, opened as the bulk reading of statements opens it (the statement's account).</summary>
+    Friend Shared Function AbrirExtracto() As FormBase
         Dim ht As New Hashtable
         ht("IDBanco") = "2300"
         ht("IDOficina") = "0001"
         ht("DigitoControl") = "00"
         ht("Cuenta") = "0000000001"
         ht("IDCSB43") = 230001
-        Dim form As Form = Nothing
+        Dim form As FormBase = Nothing
         Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOCONBAN", Nothing, ht, Nothing))
+        Return form
+    End Function
+
+    ''' <summary>The statement's movement ticked and its "Conciliación Automática" run: it runs to the end.</summary>
+    Friend Shared Sub ConciliarAutomaticamente(ByVal id As Integer)
+        Dim form As FormBase = AbrirExtracto()
+        Dim movimientos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridMovimientos")
+        movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", CStr(id))
+        movimientos.CheckRecord(movimientos.Row)
+        CollectionAssert.AreEqual({"Proceso Completado."}, Pantallas.Accion(form, "Conciliación Automática", Function(f, t) DialogResult.OK))
+    End Sub
+
+    <Test()> Public Sub ElMovimientoElegidoMuestraConQueEstaConciliado()
+        Dim form As Form = AbrirExtracto()
         ' Every movement, processed or not, with the detail panel on its journal tab.
         Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboProcesados").Value = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumProcesados.SinFiltro)
         Dim movimientos As GridEX = Pantallas.Campo(Of GridEX)(form, "GridMovimientos")
@@ -46,21 +61,9 @@
     ' matchers to the end: the journal's lines, then the pending collections and payments of the
     ' movement's debit/credit code in the days around its value date.
     <Test()> Public Sub LaConciliacionAutomaticaTrataElCargoMarcado()
-        Dim ht As New Hashtable
-        ht("IDBanco") = "2300"
-        ht("IDOficina") = "0001"
-        ht("DigitoControl") = "00"
-        ht("Cuenta") = "0000000001"
-        ht("IDCSB43") = 230001
-        Dim form As FormBase = Nothing
-        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOCONBAN", Nothing, ht, Nothing))
-        Dim movimientos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridMovimientos")
         Dim bo As New CSB43Movimientos
         Try
-            movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", "230002")
-            movimientos.CheckRecord(movimientos.Row)
-            Dim textos As List(Of String) = Pantallas.Accion(form, "Conciliación Automática", Function(f, t) DialogResult.OK)
-            CollectionAssert.AreEqual({"Proceso Completado."}, textos)
+            ConciliarAutomaticamente(230002)
         Finally
             Dim dt As DataTable = bo.SelOnPrimaryKey(230002)
             dt.Rows(0)("Procesado") = False

@@ -56,20 +56,9 @@
 
     ' MNTOCONBAN on the seeded statement, the movement checked, "Conciliación Automática"; the movement as saved, then put back.
     Private Function Conciliar(ByVal id As Integer) As DataRow
-        Dim ht As New Hashtable
-        ht("IDBanco") = "2300"
-        ht("IDOficina") = "0001"
-        ht("DigitoControl") = "00"
-        ht("Cuenta") = "0000000001"
-        ht("IDCSB43") = 230001
-        Dim form As FormBase = Nothing
-        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOCONBAN", Nothing, ht, Nothing))
-        Dim movimientos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridMovimientos")
         Dim bo As New CSB43Movimientos
         Try
-            movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", CStr(id))
-            movimientos.CheckRecord(movimientos.Row)
-            CollectionAssert.AreEqual({"Proceso Completado."}, Pantallas.Accion(form, "Conciliación Automática", Function(f, t) DialogResult.OK))
+            ConciliacionBancariaTests.ConciliarAutomaticamente(id)
             Return bo.SelOnPrimaryKey(id).Rows(0)
         Finally
             Dim dt As DataTable = bo.SelOnPrimaryKey(id)
