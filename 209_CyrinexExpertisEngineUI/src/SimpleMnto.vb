@@ -709,6 +709,12 @@ Partial Public Class SimpleMnto
                     report.Filter.Add(pkCol.ColumnName, FilterOperator.Equal, row(pkCol.ColumnName))
                 End If
             Next
+        ElseIf rInfo.ReporType = ReportType.AuxiliarTable Then
+            ' The current record is the auxiliary table's data, linked by the entity's key.
+            If Me.CurrentRow Is Nothing Then Exit Sub
+            Dim objReportAux As New ReportAuxiliarTable(Me.EntityName)
+            objReportAux.DataSource = New DataRow() {Me.CurrentRow}
+            report.DataSource = objReportAux
         End If
 
         ' Report manager events are re-raised with this form as sender.

@@ -1,6 +1,7 @@
 ' 002 AlbaranVenta: the reports of issue 46 printed from the Shell as a user prints them: MALB's print
 ' command lists the valued note of services and the quality certificate (each refused where its
-' handler says), and NOTATRANSP's "Imprimir Nota" binds the notes it groups, or those of every company.
+' handler says), and NOTATRANSP's "Imprimir Nota" binds the notes it groups, or those of every company;
+' its valued note (AV) prints the note through the auxiliary table (issue 52).
 <TestFixture()> Public Class Informes002Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -43,6 +44,16 @@
         CallByName(form.Controls.Find("ChkCertificadoCalidad", True)(0), "Checked", CallType.Let, True)
         Ayudas.Imprimir(form, "VRPTCERTIFICADOCALIDAD")
         StringAssert.Contains("990021", CStr(Ayudas.Documento().RecordSelectionFormula))
+    End Sub
+
+    ''' <summary>The valued note prints the note through the auxiliary table: the viewer's process holds it, a row a copy of the note's two.</summary>
+    <Test()> Public Sub ElAlbaranValoradoImprimeElAlbaranConSusCopias()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MALB"), SimpleMnto)
+        Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {1130001}))
+        CollectionAssert.AreEqual({"Opciones del informe"}, Ayudas.Imprimir(form, "AV"))
+        Dim proceso As String = CStr(Ayudas.Documento().RecordSelectionFormula).Split("'"c)(1)
+        Dim aux As DataTable = New DataEngine().Filter("xPrintingAuxiliarTable", New GuidFilterItem("IdProcess", New Guid(proceso)))
+        CollectionAssert.AreEqual({1130001, 1130001}, aux.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("NumericLink"))).ToArray())
     End Sub
 
     Private Shared Sub Sql(ByVal texto As String)
