@@ -19,3 +19,7 @@ VALUES ('enumavcEstadoFactura', 'avcNoFacturado', 'a0000000-0000-0000-0000-00000
        ('enumavcEstadoFactura', 'avcFacturado', 'a0000000-0000-0000-0000-000000000001', 'Facturado'),
        ('enumavcEstadoFactura', 'avcNoFacturable', 'a0000000-0000-0000-0000-000000000001', 'No Facturable')
 ON CONFLICT DO NOTHING;
+-- Its print command lists the notes' reports, printed for the ticked notes through the auxiliary table.
+INSERT INTO xprogramreport (idprograma, idinforme, predeterminado, "order")
+VALUES (md5('xprogram:IMPALBV')::uuid, md5('xreport:AV')::uuid, false, 1),
+       (md5('xprogram:IMPALBV')::uuid, md5('xreport:AVNOVAL')::uuid, false, 2) ON CONFLICT DO NOTHING;
