@@ -235,12 +235,13 @@ namespace Expertis.Stubs.SII
             return respuesta;
         }
 
-        /// <summary>A record's key: its invoice's identification (issuer, number and date), or else its
-        /// counterpart and period (the yearly records).</summary>
+        /// <summary>A record's key: its invoice's identification (issuer, number and date; not the issuer's
+        /// name, which a register and its cancellation need not both give), or else its counterpart and period
+        /// (the yearly records).</summary>
         static string Clave(object registro)
         {
             object id = Copia.Leer(registro, "IDFactura");
-            if (id != null) return Copia.Xml(id);
+            if (id != null) return string.Join("|", Copia.Xml(id).Split('|').Where(x => !x.StartsWith("NombreRazon=", StringComparison.Ordinal)));
             return Copia.Xml(Copia.Leer(registro, "Contraparte")) + "|" + Copia.Xml(Copia.Leer(registro, "PeriodoLiquidacion") ?? Copia.Leer(registro, "PeriodoImputacion"));
         }
 
