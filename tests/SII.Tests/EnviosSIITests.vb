@@ -6,22 +6,34 @@ Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
 ' 055 SII: the issued invoices' messages the SII screens' services send (ServiciosSII through the switch
 ' ControladorServicio.FacturasEmitidas), to the agencies' stand-in (stubs/SII) at the address of the
 ' settings list of the company's agency, with a certificate made at run time: a register of invoices
-' (with an invalid one), a duplicate, a change, a query of the period and a cancellation; and the same
-' register sent to a regional agency (Bizkaia) in its own contract; and the VIES check of a customer's
-' intra-community VAT number (204's mass check of identity documents), answered by the same stand-in.
+' (with an invalid one), a duplicate, a change and a query of the period; and the same register sent to a
+' regional agency (Bizkaia) in its own contract; and the VIES check of a customer's intra-community VAT number
+' (204's mass check of identity documents), answered by the same stand-in. ServiciosSII's own calls send the
+' seeded records with that certificate, put in the user's store as a trusted one and named by the SII
+' parameters: issued and received invoices (their keys, breakdowns, imports and reverse charge) and their
+' cancellations, intra-community operations and payments.
 <TestFixture()> Public Class EnviosSIITests
 
     Private agencia As AgenciaSII
     Private certificado As X509Certificate2
+    Private carpeta As String
 
     <OneTimeSetUp()> Public Sub Abrir()
         ShellSession.Open()
         agencia = New AgenciaSII("http://localhost:8084/")
         agencia.Start()
         certificado = CertificadoPrueba.Crear("B99999999", "Empresa de pruebas SII")
+        CertificadoPrueba.Instalar(certificado)
+        Parametro("SIISNCERT", certificado.SerialNumber)
+        carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "sii-" & Guid.NewGuid.ToString("N"))
+        Parametro("SIIAPPFICH", carpeta)
     End Sub
 
     <OneTimeTearDown()> Public Sub Cerrar()
+        CertificadoPrueba.Quitar(certificado)
+        Parametro("SIISNCERT", "0")
+        Parametro("SIIAPPFICH", "FicherosSII")
+        If IO.Directory.Exists(carpeta) Then IO.Directory.Delete(carpeta, True)
         agencia.Stop()
         ShellSession.Close()
     End Sub
@@ -91,14 +103,33 @@ Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
         ce.Delete(ce.SelOnPrimaryKey(envio))
     End Sub
 
-    Private Shared Sub Hacienda(ByVal valor As Integer)
+    Private Shared Sub Parametro(ByVal id As String, ByVal valor As String)
         Dim p As New SIIParametro
-        Dim dt As DataTable = p.SelOnPrimaryKey("SIIHACIEN")
-        dt.Rows(0)("Valor") = CStr(valor)
+        Dim dt As DataTable = p.SelOnPrimaryKey(id)
+        dt.Rows(0)("Valor") = valor
         p.Update(dt)
     End Sub
 
-    <Test()> Public Sub LasFacturasSeRegistranSeRechazanLasInvalidasYLasDuplicadasSeConsultanYSeAnulan()
+    ''' <summary>The SII screens' services, which present the run's certificate once Mono trusts it.</summary>
+    Private Function Servicios() As ServiciosSII
+        Dim sinConfianza As String = CertificadoPrueba.SinConfianza(certificado)
+        Assert.IsNull(sinConfianza, "Mono no valida aquí el certificado de la prueba: " & sinConfianza)
+        Return New ServiciosSII()
+    End Function
+
+    ''' <summary>The record the agency holds of this invoice number (of any book), or Nothing.</summary>
+    Private Function Registrado(ByVal numero As String) As Object
+        Return agencia.Libros().SelectMany(Function(l) agencia.Registros(l)).Where(Function(r) r.Clave.Contains("=" & numero & "|")).Select(Function(r) r.Datos).SingleOrDefault()
+    End Function
+
+    ''' <summary>The numbers of the records a service's log says were accepted, after its errors (none expected).</summary>
+    Private Shared Function Aceptados(ByVal log As Cyrinex.Expertis.Business.General.LogProcess) As List(Of String)
+        Assert.IsNotNull(log)
+        Assert.IsEmpty(log.Errors, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
+        Return log.CreatedElements.Select(Function(c) c.NElement).ToList()
+    End Function
+
+    <Test()> Public Sub LasFacturasSeRegistranSeRechazanLasInvalidasYLasDuplicadasYSeConsultan()
         ' A register of two invoices, one without a valid NIF: the agency keeps the good one.
         Dim r As FE.RespuestaLRFEmitidasType = Enviar(Mensaje(FE.ClaveTipoComunicacionType.A0, Registro("B12345678", "FV-55/1"), Registro("B1", "FV-55/2")))
         Assert.AreEqual(FE.EstadoEnvioType.ParcialmenteCorrecto, r.EstadoEnvio)
@@ -121,29 +152,76 @@ Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
         Assert.AreEqual(FE.ResultadoConsultaType.ConDatos, q.ResultadoConsulta)
         Assert.AreEqual(1, q.RegistroRespuestaConsultaLRFacturasEmitidas.Length)
         Assert.AreEqual("FV-55/1", q.RegistroRespuestaConsultaLRFacturasEmitidas(0).IDFactura.NumSerieFacturaEmisor)
+    End Sub
 
-        ' Its cancellation deletes it: the period has nothing left.
-        Dim baja As New FE.BajaLRFacturasEmitidas()
-        baja.Cabecera = New FE.CabeceraSiiBaja()
-        baja.Cabecera.Titular = New FE.PersonaFisicaJuridicaESType()
-        baja.Cabecera.Titular.NIF = "B99999999"
-        baja.Cabecera.Titular.NombreRazon = "Empresa de pruebas SII"
-        Dim b As New FE.LRBajaExpedidasType()
-        b.PeriodoLiquidacion = Registro("B12345678", "FV-55/1").PeriodoLiquidacion
-        b.IDFactura = New FE.IDFacturaExpedidaBCType()
-        b.IDFactura.IDEmisorFactura = New FE.IDFacturaExpedidaBCTypeIDEmisorFactura()
-        b.IDFactura.IDEmisorFactura.NIF = "B12345678"
-        b.IDFactura.NumSerieFacturaEmisor = "FV-55/1"
-        b.IDFactura.FechaExpedicionFacturaEmisor = "15-03-2026"
-        baja.RegistroLRBajaExpedidas = {b}
-        Dim c As New ControladorServicio.FacturasEmitidas()
-        Dim rb As FE.RespuestaLRBajaFEmitidasType = DirectCast(c.ConvertirRespuesta(c.AnulacionLRFacturasEmitidas(Url(), certificado, c.ConvertirAnulacionFE(baja)), GetType(FE.RespuestaLRBajaFEmitidasType)), FE.RespuestaLRBajaFEmitidasType)
-        Assert.AreEqual(FE.EstadoEnvioType.Correcto, rb.EstadoEnvio)
-        Assert.AreEqual(FE.ResultadoConsultaType.SinDatos, Consultar().ResultadoConsulta)
+    <Test()> Public Sub UnaFacturaSinClaveSeRegistraConLaDeSuRegimenYSuBajaLaQuitaDelPeriodo()
+        ' An invoice under cash-basis VAT without special regime key: SuministroFacturasEmitidas gives it the cash
+        ' regime's key (07, by vSIIFEClavesRegEspecial), keeps it on the invoice and sends it; BajasFacturasEmitidas
+        ' (vSIIFEBajaSII) cancels it and the agency's book of the period no longer holds it.
+        Dim s As ServiciosSII = Servicios()
+        CollectionAssert.AreEqual({"FV055-E2"}, Aceptados(s.SuministroFacturasEmitidas(enumSIITipoOperacion.Alta, {55103})))
+        Assert.AreEqual("Item07", Registrado("FV055-E2").FacturaExpedida.ClaveRegimenEspecialOTrascendencia.ToString())
+        Assert.AreEqual("07", New BE.DataEngine().Filter("tbFacturaVentaCabecera", New NumberFilterItem("IDFactura", 55103)).Rows(0)("IDClaveRegimenEspecial"))
+
+        CollectionAssert.AreEqual({"FV055-E2"}, Aceptados(s.BajasFacturasEmitidas({55103})))
+        Assert.IsNull(Registrado("FV055-E2"))
+    End Sub
+
+    <Test()> Public Sub UnServicioAUnClienteComunitarioYUnaDevolucionDeIVADeViajerosSeRegistran()
+        ' A French customer's invoice of a service is broken down by kind of operation (vSIIFEDesgloseIVAServicios);
+        ' a travellers' VAT refund goes on its own, as the refunds' register (A5, vSIICabeceraAltasViajeros).
+        Dim s As ServiciosSII = Servicios()
+        CollectionAssert.AreEqual({"FV055-E3"}, Aceptados(s.SuministroFacturasEmitidas(enumSIITipoOperacion.Alta, {55104})))
+        Dim desglose As Object = Registrado("FV055-E3").FacturaExpedida.TipoDesglose.Item
+        Assert.IsNull(desglose.Entrega)
+        Assert.AreEqual(63, Double.Parse(desglose.PrestacionServicios.Sujeta.NoExenta.DesgloseIVA(0).CuotaRepercutida, Globalization.CultureInfo.InvariantCulture))
+        CollectionAssert.AreEqual({"FV055-V1"}, Aceptados(s.SuministroFacturasEmitidas(enumSIITipoOperacion.Alta, {55105})))
+        Assert.IsNotNull(Registrado("FV055-V1"))
+    End Sub
+
+    <Test()> Public Sub UnaImportacionYUnaFacturaConInversionDelSujetoPasivoSeRegistranYSeDanDeBaja()
+        ' SuministroFacturasRecibidas: the import is an F5 (worked out with its key, vSIIFRClavesRegEspecial) with its
+        ' customs invoice's VAT (vSIIFRDesgloseIVADUA); the reverse charge is its own breakdown (vSIIFRISP).
+        ' BajasFacturasRecibidas (vSIIFRBajaSII) cancels both.
+        Dim s As ServiciosSII = Servicios()
+        CollectionAssert.AreEquivalent({"P-IMP1", "P-ISP1"}, Aceptados(s.SuministroFacturasRecibidas(enumSIITipoOperacion.Alta, {55107, 55108})))
+        Dim importacion As Object = Registrado("P-IMP1").FacturaRecibida
+        Assert.AreEqual("F5", importacion.TipoFactura.ToString())
+        Assert.AreEqual(210, Double.Parse(importacion.DesgloseFactura.DesgloseIVA(0).CuotaSoportada, Globalization.CultureInfo.InvariantCulture))
+        Dim isp As Object = Registrado("P-ISP1").FacturaRecibida.DesgloseFactura
+        Assert.IsNull(isp.DesgloseIVA)
+        Assert.AreEqual(105, Double.Parse(isp.InversionSujetoPasivo(0).CuotaSoportada, Globalization.CultureInfo.InvariantCulture))
+
+        CollectionAssert.AreEquivalent({"P-IMP1", "P-ISP1"}, Aceptados(s.BajasFacturasRecibidas({55107, 55108})))
+        Assert.IsNull(Registrado("P-IMP1"))
+        Assert.IsNull(Registrado("P-ISP1"))
+    End Sub
+
+    <Test()> Public Sub LaOperacionIntracomunitariaSeRegistraYSeDaDeBaja()
+        ' The goods a German supplier sent for repair (vSIIFIntra): its VAT number as issuer, the operation's kind
+        ' and the goods; BajasOpIntracomunitarias (vSIIFIntraBajaSII) cancels it.
+        Dim s As ServiciosSII = Servicios()
+        CollectionAssert.AreEqual({"RE-7"}, Aceptados(s.SuministroOpIntracomunitarias(enumSIITipoOperacion.Alta, {"55109"})))
+        Dim op As Object = Registrado("RE-7")
+        Assert.AreEqual("DE123456789", op.IDFactura.IDEmisorFactura.Item.ID)
+        Assert.AreEqual("A", op.OperacionIntracomunitaria.TipoOperacion.ToString())
+        Assert.AreEqual("Torno para reparación", op.OperacionIntracomunitaria.DescripcionBienes)
+
+        CollectionAssert.AreEqual({"RE-7"}, Aceptados(s.BajasOpIntracomunitarias({"55109"})))
+        Assert.IsNull(Registrado("RE-7"))
+    End Sub
+
+    <Test()> Public Sub ElPagoDeUnaFacturaRecibidaSeRegistraConSuFechaEImporte()
+        ' SuministroPagosRecibidos (vSIIPagos): the invoice as its supplier issued it, the payment's date and amount.
+        Dim s As ServiciosSII = Servicios()
+        CollectionAssert.AreEqual({"P-R1"}, Aceptados(s.SuministroPagosRecibidos(enumSIITipoOperacion.Alta, {5510201})))
+        Dim pago As Object = Registrado("P-R1").Pagos(0)
+        Assert.AreEqual(242, Double.Parse(pago.Importe, Globalization.CultureInfo.InvariantCulture))
+        Assert.AreEqual(New Date(Today.Year, 2, 20).ToString("dd-MM-yyyy"), pago.Fecha)
     End Sub
 
     <Test()> Public Sub UnaEmpresaDeBizkaiaEnviaSusFacturasASuHaciendaEnSuContrato()
-        Hacienda(enumSIIHacienda.Bizkaia)
+        Parametro("SIIHACIEN", CStr(enumSIIHacienda.Bizkaia))
         Try
             Dim r As FE.RespuestaLRFEmitidasType = Enviar(Mensaje(FE.ClaveTipoComunicacionType.A0, Registro("B48000001", "FVB-1")))
             Assert.AreEqual(FE.EstadoEnvioType.Correcto, r.EstadoEnvio)
@@ -152,7 +230,7 @@ Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
             Assert.AreEqual(1, agencia.Registros(GetType(FE.bizkaia.siiService).Namespace).Count)
             Assert.AreEqual(0, agencia.Registros(GetType(FE.siiService).Namespace).Where(Function(x) x.Clave.Contains("FVB-1")).Count)
         Finally
-            Hacienda(enumSIIHacienda.Estatal)
+            Parametro("SIIHACIEN", CStr(enumSIIHacienda.Estatal))
         End Try
     End Sub
 

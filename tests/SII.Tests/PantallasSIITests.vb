@@ -35,6 +35,25 @@ Imports Janus.Windows.GridEX
         CollectionAssert.DoesNotContain(Pantallas.Columna(grid, "NFactura"), "FC040-1")
     End Sub
 
+    <Test()> Public Sub VisualizarDatosBajaMuestraLaBajaDelBienDeLaPrimeraFila()
+        ' The goods grid's "Visualizar Datos Baja" on its first row shows, in the XML viewer, the cancellation of
+        ' that good (vSIIFBIBajaSII): the company as holder and the invoice of the good.
+        Dim form As CIMntoBase = Consultar("CISIIBIENESINV", Today.Year)
+        Dim grid As Grid = Pantallas.Control(Of Grid)(form, "GridBienesInversion")
+        grid.Row = 0
+        Dim numero As String = CStr(New BE.DataEngine().Filter("vSIIFBI", New StringFilterItem("ID", CStr(grid.GetValue("ID")))).Rows(0)("NumSerieFacturaEmisor"))
+        Dim xml As String = Nothing
+        Dim accion As Cyrinex.Expertis.Engine.UI.Action = grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = General.cnACCION_VISUALIZAR_DATOS_BAJA)
+        Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
+            Function(f As Form, texto As String)
+                If TypeOf f Is frmVisorXML Then xml = Pantallas.Control(Of RichTextBox)(f, "rtxtTexto").Text
+                Return DialogResult.OK
+            End Function)
+        StringAssert.Contains("<BajaLRBienesInversion>", xml)
+        StringAssert.Contains("<NIF>A00000000</NIF>", xml)
+        StringAssert.Contains(">" & numero & "</NumSerieFacturaEmisor>", xml)
+    End Sub
+
     <Test()> Public Sub CobrosEmitidosMuestraLosCobrosDeLasFacturasDelEjercicio()
         Dim form As CIMntoBase = Consultar("CISIICOBROS", Today.Year)
         Dim grid As GridEX = Pantallas.Control(Of GridEX)(form, "GridVencimientos")

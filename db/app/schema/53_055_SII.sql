@@ -326,9 +326,26 @@ CREATE OR REPLACE VIEW "vSIIFRIdentificacion" AS
     FROM "tbFacturaCompraCabecera" c
     LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor";
 
+-- An issued invoice's bases by VAT type, split into goods and services: the services' part of a base is the
+-- amount of its lines of items whose type is a service (tbMaestroTipoArticulo.Servicio), the rest is goods.
+CREATE OR REPLACE VIEW "vSIIFEBases" AS
+    WITH s AS (SELECT l."IDFactura", l."IDTipoIva", SUM(l."ImporteA") AS "BaseImponible", SUM(l."ImpIva") AS "ImpIva"
+               FROM "tbFacturaVentaLinea" l
+               JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+               JOIN "tbMaestroTipoArticulo" ta ON ta."IDTipo" = a."IDTipo"
+               WHERE ta."Servicio" GROUP BY l."IDFactura", l."IDTipoIva")
+    SELECT b."IDFactura", b."IDTipoIva", false AS "Servicios", b."BaseImponible" - COALESCE(s."BaseImponible", 0) AS "BaseImponible",
+           b."ImpIva" - COALESCE(s."ImpIva", 0) AS "ImpIva", b."ImpRE"
+    FROM "tbFacturaVentaBaseImponible" b
+    LEFT JOIN s ON s."IDFactura" = b."IDFactura" AND s."IDTipoIva" = b."IDTipoIva"
+    WHERE b."BaseImponible" <> COALESCE(s."BaseImponible", 0)
+    UNION ALL
+    SELECT s."IDFactura", s."IDTipoIva", true, s."BaseImponible", s."ImpIva", 0 FROM s;
+
 -- The issued invoices to declare: the company as issuer, the invoice's number and date, its customer as
--- counterpart, its keys (type F1 and general regime 01 where the invoice has none), subject and not exempt
--- (S1), the invoice it corrects.
+-- counterpart (identified by the document type of the invoice or the customer), its keys (type F1 and general
+-- regime 01 where the invoice has none), subject and not exempt (S1) or exempt where a base's VAT type has an
+-- exemption cause, goods and services (by its bases), the invoice it corrects.
 CREATE OR REPLACE VIEW "vSIIFE" AS
     SELECT c."IDFactura", c."NFactura", i."Ejercicio", i."Periodo", i."Contabilizado",
            upper(d."CIF") AS "IDEmisorFactura", upper(c."NFactura") AS "NumSerieFacturaEmisor",
@@ -348,25 +365,35 @@ CREATE OR REPLACE VIEW "vSIIFE" AS
            COALESCE(c."RazonSocial", cl."RazonSocial", cl."DescCliente") AS "ContraparteNombreRazon",
            NULL::varchar AS "ContraparteNIFRepresentante",
            COALESCE(c."CifCliente", cl."CifCliente") AS "ContraparteNIF", COALESCE(c."CifCliente", cl."CifCliente") AS "ContraparteDocumentoID",
-           pa."CodigoISO" AS "ContraparteCodigoISO", NULL::varchar AS "ContraparteClaveIdentificacion",
+           pa."CodigoISO" AS "ContraparteCodigoISO",
+           CASE WHEN COALESCE(c."TipoDocIdentidad", cl."TipoDocIdentidad") BETWEEN 2 AND 6
+                THEN lpad(COALESCE(c."TipoDocIdentidad", cl."TipoDocIdentidad")::varchar, 2, '0') END AS "ContraparteClaveIdentificacion",
            COALESCE(c."CensadoAEAT", true) AS "CensadoAEAT",
-           false AS "TieneInmuebles", false AS "TieneExento", false AS "TieneExentoServicios",
+           false AS "TieneInmuebles", COALESCE(x."Exento", false) AS "TieneExento", COALESCE(x."ExentoServicios", false) AS "TieneExentoServicios",
            NULL::numeric AS "ImporteNoSujetaOtros", NULL::numeric AS "ImporteNoSujetaTAI",
            NULL::numeric AS "ServiciosImporteNoSujetaOtros", NULL::numeric AS "ServiciosImporteNoSujetaTAI",
-           'S1'::varchar AS "TipoNoExenta", NULL::varchar AS "ServiciosTipoNoExenta", true AS "Entrega", false AS "Servicios"
+           'S1'::varchar AS "TipoNoExenta", CASE WHEN x."Servicios" THEN 'S1' END::varchar AS "ServiciosTipoNoExenta",
+           NOT COALESCE(x."Servicios", false) OR x."Entrega" AS "Entrega", COALESCE(x."Servicios", false) AS "Servicios"
     FROM "tbFacturaVentaCabecera" c
     JOIN "vSIIFEIdentificacion" i ON i."IDFactura" = c."IDFactura"
+    LEFT JOIN LATERAL (SELECT bool_or(b."Servicios") AS "Servicios", bool_or(NOT b."Servicios") AS "Entrega",
+                              bool_or(NOT b."Servicios" AND t."CausaExencion" <> '') AS "Exento",
+                              bool_or(b."Servicios" AND t."CausaExencion" <> '') AS "ExentoServicios"
+                       FROM "vSIIFEBases" b LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+                       WHERE b."IDFactura" = c."IDFactura") x ON true
     LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
     LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = COALESCE(c."IDPais", cl."IDPais")
     LEFT JOIN "tbFacturaVentaCabecera" r ON r."IDFactura" = c."IDFacturaRectificada"
     CROSS JOIN (SELECT "CIF" FROM "tbDatosEmpresa" ORDER BY "ID" LIMIT 1) d
     WHERE COALESCE(c."EnviarSII", true);
--- Its VAT breakdown: each VAT type's rate, base and tax (and equivalence surcharge) of the invoice's bases.
+-- Its VAT breakdown: each VAT type's rate, base and tax (and equivalence surcharge) of the invoice's bases
+-- not exempt.
 CREATE OR REPLACE VIEW "vSIIFEDesgloseIVA" AS
     SELECT b."IDFactura", b."IDTipoIva", t."Factor" AS "TipoImpositivo", b."BaseImponible", b."ImpIva" AS "CuotaRepercutida",
            NULLIF(t."IVARE", 0) AS "TipoRecargoEquivalencia", NULLIF(b."ImpRE", 0) AS "CuotaRecargoEquivalencia", false AS "Servicios"
     FROM "tbFacturaVentaBaseImponible" b
-    LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva";
+    LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+    WHERE COALESCE(t."CausaExencion", '') = '';
 ALTER TABLE "tbSIIControlEnvioLinea" ADD COLUMN IF NOT EXISTS "NumSerieFacturaEmisorResuFin" varchar(60);
 
 -- The further keys of special regime an invoice may carry and whether a purchase is an import (read by
@@ -386,7 +413,8 @@ CREATE OR REPLACE VIEW "vSIIFRImportacion" AS
     JOIN "tbFacturaCompraCabecera" a ON a."IDFactura" = c."IDFacturaDUA";
 
 -- The received invoices to declare: the supplier as issuer and counterpart, its number and date, the
--- invoice's keys (type F1 and general regime 01 where it has none), its VAT deducted, without reverse charge.
+-- invoice's keys (type F1 and general regime 01 where it has none), its VAT deducted, with reverse charge (ISP)
+-- where a base's VAT type is charged to oneself (IVASinRepercutir) and without it where another is.
 CREATE OR REPLACE VIEW "vSIIFR" AS
     SELECT c."IDFactura", c."IDFactura"::varchar || '-' || COALESCE(i."IDFacturaAduana"::varchar, '') AS "IDFactDUA",
            i."IDFacturaAduana", im."NumeroDUA", c."NFactura", c."NReferencia", i."Ejercicio", i."Periodo", i."Contabilizado",
@@ -407,18 +435,23 @@ CREATE OR REPLACE VIEW "vSIIFR" AS
            NULL::varchar AS "ContraparteNIFRepresentante",
            COALESCE(c."CifProveedor", p."CifProveedor") AS "ContraparteNIF", COALESCE(c."CifProveedor", p."CifProveedor") AS "ContraparteDocumentoID",
            pa."CodigoISO" AS "ContraparteCodigoISO", NULL::varchar AS "ContraparteClaveIdentificacion",
-           COALESCE(c."CensadoAEAT", true) AS "CensadoAEAT", true AS "NoISP", false AS "ISP"
+           COALESCE(c."CensadoAEAT", true) AS "CensadoAEAT", COALESCE(x."NoISP", true) AS "NoISP", COALESCE(x."ISP", false) AS "ISP"
     FROM "tbFacturaCompraCabecera" c
     JOIN "vSIIFRIdentificacion" i ON i."IDFactura" = c."IDFactura"
+    LEFT JOIN LATERAL (SELECT bool_or(t."IVASinRepercutir" > 0) AS "ISP", bool_or(COALESCE(t."IVASinRepercutir", 0) = 0) AS "NoISP"
+                       FROM "tbFacturaCompraBaseImponible" b LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+                       WHERE b."IDFactura" = c."IDFactura") x ON true
     LEFT JOIN "vSIIFRImportacion" im ON im."IDFacturaImportacion" = c."IDFactura"
     LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor"
     LEFT JOIN "tbMaestroPais" pa ON pa."IDPais" = COALESCE(c."IDPais", p."IDPais")
     LEFT JOIN "tbFacturaCompraCabecera" r ON r."IDFactura" = c."IDFacturaRectificada"
     WHERE COALESCE(c."EnviarSII", true);
--- Its VAT breakdown: each VAT type's rate, base and tax (and equivalence surcharge) of the invoice's bases.
+-- Its VAT breakdown: each VAT type's rate, base and tax (and equivalence surcharge) of the invoice's bases
+-- without reverse charge.
 CREATE OR REPLACE VIEW "vSIIFRDesgloseIVA" AS
     SELECT b."IDFactura", b."IDTipoIva", t."Factor" AS "TipoImpositivo", b."BaseImponible", b."ImpIva" AS "CuotaSoportada",
            NULLIF(t."IVARE", 0) AS "TipoRecargoEquivalencia", NULLIF(b."ImpRE", 0) AS "CuotaRecargoEquivalencia",
            NULL::numeric AS "ImporteCompensacionREAGYP", NULL::numeric AS "PorcentCompensacionREAGYP"
     FROM "tbFacturaCompraBaseImponible" b
-    LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva";
+    LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+    WHERE COALESCE(t."IVASinRepercutir", 0) = 0;

@@ -128,3 +128,57 @@ ON CONFLICT DO NOTHING;
 INSERT INTO tbfacturacomprabaseimponible (idfactura, idtipoiva, baseimponible, baseimponiblea, factor, impiva, impivaa)
 VALUES (55102, 'V002G', 200, 200, 21, 42, 42)
 ON CONFLICT DO NOTHING;
+-- What the SII services' other paths send, of this year: an issued invoice without special regime key under
+-- cash-basis VAT (its key is the cash regime's, 07); a service to an intra-community customer (broken down by
+-- kind of operation); a travellers' VAT refund; an import with its customs invoice (DUA); a received invoice of
+-- reverse charge (VAT type I040); an intra-community operation (goods sent by a German supplier for repair); and
+-- a payment of the received invoice FC055-R1.
+INSERT INTO tbsiilistacodigoslinea (idlista, idcodigo, desccodigo, siivalorenum) VALUES
+    ('L3.1', '07', 'Régimen especial del criterio de caja', 6)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestrotipoarticulo (idtipo, desctipo, servicio, venta) VALUES ('S055', 'Servicios', true, true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, idtipo, idtipoiva, activo, venta) VALUES
+    ('A055SERV', 'Asesoría técnica', 'S055', 'V002G', true, true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturaventacabecera (idfactura, nfactura, fechafactura, idcliente, cifcliente, razonsocial, idpais, idmoneda, estado,
+                                    enviarsii, ivacaja, devolucionivaviajeros, idclaveregimenespecial, idclavetipofactura,
+                                    baseimponible, impiva, imptotal)
+VALUES (55103, 'FV055-E2', date_trunc('year', now()) + interval '21 days', 'C055SII', 'B55000001', 'Comercial SII, S.L.', 'ES', 'EUR', 1,
+        true, true, false, NULL, NULL, 100, 21, 121),
+       (55104, 'FV055-E3', date_trunc('year', now()) + interval '22 days', 'C055VIES', 'FR40303265045', 'Distribution Lyon SARL', 'FR',
+        'EUR', 1, true, false, false, '01', 'F1', 300, 63, 363),
+       (55105, 'FV055-V1', date_trunc('year', now()) + interval '23 days', 'C055SII', 'B55000001', 'Comercial SII, S.L.', 'ES', 'EUR', 1,
+        true, false, true, '01', 'F1', 50, 10.5, 60.5)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturaventabaseimponible (idfactura, idtipoiva, baseimponible, baseimponiblea, factor, impiva, impivaa) VALUES
+    (55103, 'V002G', 100, 100, 21, 21, 21), (55104, 'V002G', 300, 300, 21, 63, 63), (55105, 'V002G', 50, 50, 21, 10.5, 10.5)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturaventalinea (idlineafactura, idfactura, idarticulo, descarticulo, cantidad, precio, importe, importea, idtipoiva, impiva)
+VALUES (5510401, 55104, 'A055SERV', 'Asesoría técnica', 1, 300, 300, 300, 'V002G', 63)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestroproveedor (idproveedor, descproveedor, razonsocial, cifproveedor, idpais, tipodocidentidad, direccion, codpostal, poblacion)
+VALUES ('P055UE', 'Werkzeug Schmidt', 'Werkzeug Schmidt GmbH', 'DE123456789', 'DE', 2, 'Hauptstraße 5', '80331', 'München')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturacompracabecera (idfactura, nfactura, sufactura, fechafactura, sufechafactura, idproveedor, cifproveedor, idpais,
+                                     idmoneda, estado, enviarsii, importacion, idfacturadua, tipooperintra, idclaveregimenespecial,
+                                     idclavetipofactura, baseimponible, impiva, imptotal)
+VALUES (55106, 'FC055-DUA', 'DUA-055', date_trunc('year', now()) + interval '24 days', date_trunc('year', now()) + interval '24 days',
+        'P015PRV', 'B01500001', 'ES', 'EUR', 1, false, false, NULL, NULL, '01', 'F5', 1000, 210, 1210),
+       (55107, 'FC055-IMP', 'P-IMP1', date_trunc('year', now()) + interval '24 days', date_trunc('year', now()) + interval '22 days',
+        'P015PRV', 'B01500001', 'ES', 'EUR', 1, true, true, 55106, NULL, NULL, NULL, 1000, 0, 1000),
+       (55108, 'FC055-ISP', 'P-ISP1', date_trunc('year', now()) + interval '25 days', date_trunc('year', now()) + interval '25 days',
+        'P015PRV', 'B01500001', 'ES', 'EUR', 1, true, false, NULL, NULL, '01', 'F1', 500, 0, 500),
+       (55109, 'FC055-UE1', 'RE-7', date_trunc('year', now()) + interval '26 days', date_trunc('year', now()) + interval '26 days',
+        'P055UE', 'DE123456789', 'DE', 'EUR', 1, true, false, NULL, 0, '09', 'F1', 0, 0, 0)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturacomprabaseimponible (idfactura, idtipoiva, baseimponible, baseimponiblea, factor, impiva, impivaa, impsinrepercutira)
+VALUES (55106, 'V002G', 1000, 1000, 21, 210, 210, 0), (55108, 'I040', 500, 500, 0, 0, 0, 105)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturacompralinea (idlineafactura, idfactura, descarticulo, cantidad, precio, importe, importea)
+VALUES (5510901, 55109, 'Torno para reparación', 1, 0, 0, 0)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbpago (idpago, idfactura, nfactura, idproveedor, idmoneda, fechavencimiento, fechapago, impvencimiento, impvencimientoa, situacion)
+VALUES (5510201, 55102, 'FC055-R1', 'P015PRV', 'EUR', date_trunc('year', now()) + interval '50 days',
+        date_trunc('year', now()) + interval '50 days', 242, 242, 1)
+ON CONFLICT DO NOTHING;
