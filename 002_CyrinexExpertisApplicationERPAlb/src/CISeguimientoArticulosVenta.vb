@@ -66,7 +66,7 @@ Public Class CISeguimientoArticulosVenta
 
     Private Sub VerCliente()
 
-        ExpertisApp.OpenForm("MCLIENTE", New NumberFilterItem("IDCliente", FilterOperator.Equal, Grid.Value("IDCliente")))
+        ExpertisApp.OpenForm("MCLIENTE", New StringFilterItem("IDCliente", FilterOperator.Equal, Grid.Value("IDCliente")))
 
     End Sub
 

@@ -130,6 +130,17 @@
         CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDLineaAlbaran"), "990023")
     End Sub
 
+    ' "Ver Cliente" opens the customers (MCLIENTE) on the line's customer, a text key (issue 55).
+    <Test()> Public Sub SeguimientoArticulosVentaAbreElClienteDeLaLinea()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("CISEGARTV"), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        form.Grid.Row = Pantallas.Fila(form.Grid, "IDLineaAlbaran", "990023")
+        Dim ver As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Ver Cliente")
+        Pantallas.SinMensajes(Sub() ver.ActionSub.Invoke())
+        Dim cliente As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MCLIENTE")
+        Assert.AreEqual("V002CLI", CStr(cliente.CurrentRow("IDCliente")))
+    End Sub
+
     <Test()> Public Sub NotaTransportistaMuestraLosAlbaranes()
         Dim form As CIMnto = DirectCast(Pantallas.Abrir("NOTATRANSP"), CIMnto)
         ' The notes of any company, whatever the company of their carrier's note or DAA.
