@@ -31,7 +31,7 @@ Partial Public Class CIRechazosProveedor
 
         ' Opens MCINCEXT filtered to the IDIncidencia of the grid's current row, so the action
         ' works on a single incident.
-        ExpertisApp.OpenForm("MCINCEXT", New FilterItem("IDIncidencia", FilterOperator.Equal, Grid.GetValue("IDIncidencia"), FilterType.Numeric), Nothing, Nothing)
+        ExpertisApp.OpenForm("MCINCEXT", New FilterItem("IDIncidencia", FilterOperator.Equal, Grid.GetValue("IDIncidencia"), FilterType.String), Nothing, Nothing)
 
     End Sub
 
@@ -57,9 +57,9 @@ Partial Public Class CIRechazosProveedor
     ' Aplica los filtros seleccionados por el usuario
     Private Sub AplicarFiltros(ByRef e As QueryExecutingEventArgs)
 
-        e.Filter.Add("IDIncidencia", FilterOperator.Equal, AdvProblema.Value, FilterType.Numeric)
-        e.Filter.Add("IDProveedor", FilterOperator.Equal, AdvProveedor.Value, FilterType.Numeric)
-        e.Filter.Add("IDArticulo", FilterOperator.Equal, AdvArticulo.Value, FilterType.Numeric)
+        e.Filter.Add("IDIncidencia", FilterOperator.Equal, AdvProblema.Value, FilterType.String)
+        e.Filter.Add("IDProveedor", FilterOperator.Equal, AdvProveedor.Value, FilterType.String)
+        e.Filter.Add("IDArticulo", FilterOperator.Equal, AdvArticulo.Value, FilterType.String)
 
         ' Both ends of each range are inclusive. The first pair filters the expected report date
         ' and the second the actual receipt date. Each bound is added on its own, so one end can

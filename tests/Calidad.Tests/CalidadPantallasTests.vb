@@ -212,6 +212,27 @@
         End Try
     End Sub
 
+    ' The supplier rejections of the incident, supplier and item asked for (text keys); "Abrir Incidencias
+    ' Proveedor" opens the incident (MCINCEXT) (issue 55).
+    <Test()> Public Sub RechazosProveedorFiltraYAbreLaIncidencia()
+        Dim form As CIMnto = DirectCast(Abrir("CIRECHPROV"), CIMnto)
+        Try
+            Control(Of AdvSearch)(form, "AdvProblema").Value = "INC000900"
+            Control(Of AdvSearch)(form, "AdvProveedor").Value = "CALPROV"
+            Control(Of AdvSearch)(form, "AdvArticulo").Value = "CAL-VALV"
+            form.Execute()
+            Application.DoEvents()
+            CollectionAssert.AreEqual(New String() {"INC000900"}, Campo(form.Grid, "IDIncidencia"), String.Join(" / ", Dialogos))
+            form.Grid.Row = 0
+            form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Incidencias Proveedor").ActionSub.Invoke()
+            Application.DoEvents()
+            Dim incidencia As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MCINCEXT")
+            Assert.AreEqual("INC000900", CStr(incidencia.CurrentRow("IDIncidencia")), String.Join(" / ", Dialogos))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoProveedorAuditoriaMuestraElProveedor()
         Dim form As SimpleMnto = DirectCast(Abrir("MPROVAUDIT"), SimpleMnto)
         Try
