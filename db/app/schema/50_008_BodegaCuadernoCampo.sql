@@ -405,9 +405,10 @@ CREATE TABLE IF NOT EXISTS "tbBdgCuadernoCampoEstatalFertilizacion" (
     "UsuarioAudi" varchar(50)
 );
 
--- The notebook's grids: each line with its vineyard's code and name.
+-- The notebook's grids: each line with its vineyard's code and name (the crop parcels' SIGPAC vineyard is
+-- the line's own, which "Abrir Finca Sigpac" opens by IDFincaSigPac).
 CREATE OR REPLACE VIEW "vBdgCuadernoCampoEstatalParcelasAgro" AS
-SELECT l.*, f."CFinca", f."DescFinca", f."CFinca" AS "CFincaSigpac" FROM "tbBdgCuadernoCampoEstatalParcelasAgro" l LEFT JOIN "tbBdgFinca" f ON f."IDFinca" = l."IDFinca";
+SELECT l.*, f."CFinca", f."DescFinca", f."CFinca" AS "CFincaSigpac", f."IDFinca" AS "IDFincaSigPac" FROM "tbBdgCuadernoCampoEstatalParcelasAgro" l LEFT JOIN "tbBdgFinca" f ON f."IDFinca" = l."IDFinca";
 
 CREATE OR REPLACE VIEW "vBdgCuadernoCampoEstatalParcelasMedioAmb" AS
 SELECT l.*, f."CFinca", f."DescFinca", z."NZonaEspecifica", z."DescZonaEspecifica"
