@@ -170,4 +170,30 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' "Abrir Tipos de ..." opens the master's own screen by the alias GeneralSilicie names (MTALB, MTIVA,
+    ''' MNTOTC; BDGTIPOOP on the row's operation type), which lists the row's type (issue 55).
+    ''' </summary>
+    <Test()> Public Sub LosTiposSilicieAbrenSuMaestro()
+        For Each c As String() In {New String() {"BDGSILTALB", "Abrir Tipos de Albarán", "IDTipoAlbaran", "S066TA", "MTALB"},
+                                   New String() {"BDGSILTIVA", "Abrir Tipos de IVA", "IDTipoIva", "S066IV", "MTIVA"},
+                                   New String() {"BDGSILTCLI", "Abrir Tipos de Cliente", "IDTipoCliente", "S066TC", "MNTOTC"},
+                                   New String() {"BDGSILTOPE", "Abrir Tipos de Operación", "IDTipoOperacion", "S066OP", "BDGTIPOOP"}}
+            Try
+                Dim form As CIMnto = Consultar(c(0))
+                form.Grid.Row = Pantallas.Fila(form.Grid, c(2), c(3))
+                Dim abrir = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = c(1)).ActionSub
+                Pantallas.SinMensajes(Sub() abrir.Invoke())
+                Dim maestro As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = c(4))
+                If TypeOf maestro Is SimpleMnto Then
+                    Assert.AreEqual(c(3), CStr(DirectCast(maestro, SimpleMnto).CurrentRow(c(2))), c(4))
+                Else
+                    CollectionAssert.Contains(Pantallas.Columna(DirectCast(maestro, GridMnto).Grid, c(2)), c(3), c(4))
+                End If
+            Finally
+                ShellSession.CloseForms()
+            End Try
+        Next
+    End Sub
+
 End Class

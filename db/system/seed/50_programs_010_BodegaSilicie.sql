@@ -66,3 +66,20 @@ SELECT e.nombenum, e.nombmiembro, 'a0000000-0000-0000-0000-000000000001'::uuid, 
  WHERE NOT EXISTS (SELECT 1 FROM xenumeratetraslation x WHERE x.nombenum = e.nombenum AND x.nombmiembro = e.nombmiembro AND x.ididioma = 'a0000000-0000-0000-0000-000000000001'::uuid);
 SELECT standin.seed_entity('TipoDocumento', 'tbMaestroTipoDocumento', 'Cyrinex.Expertis.Business.Negocio.TipoDocumento',
                            'Expertis.Business.Negocio', 'DescTipoDocumento', '{IDTipoDocumento}', '{DescTipoDocumento}');
+
+-- The aliases the SILICIE type screens' "Abrir Tipos de ..." open the masters by (GeneralSilicie), where
+-- the screen is in the build under another alias: a second program row for the same class (no menu
+-- item: the screen's own row has one), for the administrators' group. Ids as standin.seed_program
+-- derives them: MTALB (061 MTIPOALBARAN), MTIVA (061 MTIPOIVA), BDGTIPOOP (005 BDGTIPOOPERACION, on
+-- the row's IDTipoOperacion), MNTOTC (016 MTIPOCLIENTE).
+INSERT INTO xprogram (idprograma, alias, caption, formcaption, imagen, tipo, assembly, class, url, domain)
+SELECT md5('xprogram:' || a.alias)::uuid, a.alias, a.caption, a.caption, NULL, 0, a.assembly, a.class, NULL, NULL
+  FROM (VALUES
+    ('MTALB', 'Tipos de albarán', 'Expertis.Application.ERP.Tipos', 'Cyrinex.Expertis.Application.ERP.Tipos.MntoTipoAlbaran'),
+    ('MTIVA', 'Tipos de IVA', 'Expertis.Application.ERP.Tipos', 'Cyrinex.Expertis.Application.ERP.Tipos.MntoTipoIva'),
+    ('BDGTIPOOP', 'Tipos de Operación', 'Expertis.Application.ERP.Bodega', 'Cyrinex.Expertis.Application.ERP.Bodega.BdgTipoOperacion'),
+    ('MNTOTC', 'Tipos de cliente', 'Expertis.Application.ERP.Clientes', 'Cyrinex.Expertis.Application.ERP.Clientes.MntoTiposCliente')
+  ) AS a (alias, caption, assembly, class);
+INSERT INTO xgroupprogram (idgrupo, idprograma)
+SELECT '90000000-0000-0000-0000-000000000001', md5('xprogram:' || a)::uuid
+  FROM unnest(ARRAY['MTALB', 'MTIVA', 'BDGTIPOOP', 'MNTOTC']) AS a;
