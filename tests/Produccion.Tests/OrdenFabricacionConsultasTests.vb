@@ -2,7 +2,8 @@
 ' fabricación), each showing the seeded order OF045-0001 (990450) through its own view: the factory
 ' situation, by centre, the orders' progress, the sales orders sent to the factory, the production
 ' reports with their rejected and doubtful parts, the lots given to the components and the real cost;
-' and the closing of orders, which closes OF045-0002 (990460), all of it made.
+' the closing of orders, which closes OF045-0002 (990460), all of it made; and the labels of a report
+' printed again.
 <TestFixture()> Public Class OrdenFabricacionConsultasTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -137,8 +138,23 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' "Reimprimir" of the ticked report 990454 of OF045-0001: its 5 good tables at 2 a box (the
+    ''' article's) make labels of 2, 2 and 1, shown in the viewer as ETIEMP (no thermal printer).
+    ''' </summary>
     <Test()> Public Sub ReimpresionEtiquetaMuestraLasEtiquetasDelParte()
-        CollectionAssert.Contains(Consulta("REIMPETIQOF", "NOrden"), "OF045-0001")
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("REIMPETIQOF"), Cyrinex.Expertis.Engine.UI.CIMnto)
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Pantallas.Marcar(form, "IDOFControl", "990454")
+            Assert.IsEmpty(Pantallas.Accion(form, "Reimprimir", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK))
+            StringAssert.EndsWith("ETIEMP.rpt", Ayudas.Documento().FileName)
+            Dim etiquetas As DataRow() = Ayudas.Informe().Select()
+            CollectionAssert.AreEqual({2, 2, 1}, etiquetas.Select(Function(r) CInt(r("QPieza"))).ToList())
+            Assert.IsTrue(etiquetas.All(Function(r) CStr(r("IDArticulo")) = "P045-MESA" AndAlso CStr(r("IDOperario")) = "O115"))
+        Finally
+            ShellSession.CloseForms()
+        End Try
     End Sub
 
     <Test()> Public Sub CIInventarioEnCursoValoraLaOperacionDeLaOrdenEmpezada()

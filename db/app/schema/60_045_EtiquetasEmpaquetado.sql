@@ -8,3 +8,9 @@ SELECT p."IDOFControl", p."IDOrden", o."NOrden", o."IDArticulo", a."DescArticulo
   FROM "tbOFControl" p
   JOIN "tbOrdenFabricacion" o ON o."IDOrden" = p."IDOrden"
   LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = o."IDArticulo";
+
+-- The same labels as ReimpresionEtiqueta's "Reimprimir" reads them (GenerarEtiquetas2): a work
+-- report of an order, its article, date, operator, lot and drawing level.
+CREATE OR REPLACE VIEW "vRptEtiquetasEmpaquetado2" AS
+SELECT "IDOFControl", "IDOrden", "IDArticulo", "DescArticulo", "FechaMovimiento", "IdOperario", "Lote", "NivelPlano"
+  FROM "vRptEtiquetasEmpaquetado";

@@ -1,10 +1,10 @@
 -- 045 OrdenFabricacion: a made article (P045-MESA, a table made of a board P045-TABLERO at the
--- assembly bench P045C, 30 an hour of machine and 20 of labour) and its work order OF045-0001 for 10
--- tables in warehouse A4ALM, started (5 made), with its material, its one operation and the sales
--- order it came from (structure E1, route R1).
-INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, idtipo, idfamilia, gestionstock, fabrica, activo)
-VALUES ('P045-MESA', 'Mesa de comedor', 'A4PT', 'A4F1', true, true, true),
-       ('P045-TABLERO', 'Tablero de roble', 'A4MP', 'A4F2', true, false, true)
+-- assembly bench P045C, 30 an hour of machine and 20 of labour, packed 2 a box) and its work order
+-- OF045-0001 for 10 tables in warehouse A4ALM, started (5 made), with its material, its one operation
+-- and the sales order it came from (structure E1, route R1).
+INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, idtipo, idfamilia, gestionstock, fabrica, activo, qembalaje)
+VALUES ('P045-MESA', 'Mesa de comedor', 'A4PT', 'A4F1', true, true, true, 2),
+       ('P045-TABLERO', 'Tablero de roble', 'A4MP', 'A4F2', true, false, true, 0)
 ON CONFLICT DO NOTHING;
 INSERT INTO tbmaestrocentro (idcentro, desccentro, tasaejecuciona, tasamanoobraa, idseccion)
 VALUES ('P045C', 'Banco de montaje', 30, 20, 'PRD')
