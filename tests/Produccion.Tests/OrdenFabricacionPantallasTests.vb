@@ -183,4 +183,25 @@
         End Try
     End Sub
 
+    ' The operation's "Generar Incidencia" makes an internal incident of it, numbered by the incidents'
+    ' default counter (NCI), kept on the operation and opened (MCINCINT); deleted, it leaves the operation.
+    <Test()> Public Sub LaOperacionGeneraSuIncidenciaInterna()
+        Dim incidencias As BusinessHelper = Nothing, generada As DataTable = Nothing
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
+            incidencias = BusinessHelper.CreateBusinessObject("IncidenciaInterna")
+            Dim a As Cyrinex.Expertis.Engine.UI.Action = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "grxOperaciones").Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Generar Incidencia")
+            CollectionAssert.IsEmpty(Pantallas.Responder(Sub() a.ActionSub.Invoke()))
+            generada = incidencias.Filter(New NumberFilterItem("IDOrdenRuta", 990452))
+            Assert.AreEqual(1, generada.Rows.Count)
+            StringAssert.StartsWith("NCI", CStr(generada.Rows(0)("IDIncidencia")))
+            Assert.AreEqual(generada.Rows(0)("IDIncidencia"), New OrdenRuta().SelOnPrimaryKey(990452).Rows(0)("IDIncidencia"))
+            Dim abierta As Cyrinex.Expertis.Engine.UI.SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MCINCINT")
+            Assert.AreEqual(generada.Rows(0)("IDIncidencia"), abierta.CurrentRow("IDIncidencia"))
+        Finally
+            Pantallas.Cerrar()
+            If generada IsNot Nothing Then incidencias.Delete(generada)
+        End Try
+    End Sub
+
 End Class

@@ -1,11 +1,14 @@
 -- 045 OrdenFabricacion: the work order screens. The order's location and notes, its operations'
--- quality analysis state (enumanaEstado), and the views the screens read: the order with its
+-- quality analysis state (enumanaEstado) and their cause and account of non-quality (which the internal
+-- incident an operation generates takes), and the views the screens read: the order with its
 -- article, its materials, operations, their progress and tools; the factory situation, the closing
 -- of orders, their real cost and the production reports' queries. (After 50_081, which creates the
 -- work order tables.)
 ALTER TABLE "tbOrdenFabricacion" ADD COLUMN IF NOT EXISTS "IDUbicacion" varchar(25);
 ALTER TABLE "tbOrdenFabricacion" ADD COLUMN IF NOT EXISTS "Observaciones" varchar(1000);
 ALTER TABLE "tbOrdenRuta" ADD COLUMN IF NOT EXISTS "EstadoAnalisis" integer DEFAULT 0;
+ALTER TABLE "tbOrdenRuta" ADD COLUMN IF NOT EXISTS "IDCausa" varchar(25);
+ALTER TABLE "tbOrdenRuta" ADD COLUMN IF NOT EXISTS "IDCuenta" varchar(25);
 
 -- The work order screen (MntoOrdenFabricacion) and the orders' explosion.
 CREATE OR REPLACE VIEW "frmMntoOrdenFabricacion" AS
