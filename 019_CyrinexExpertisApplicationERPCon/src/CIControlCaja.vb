@@ -228,7 +228,7 @@ Partial Public Class CIControlCaja
       ElseIf Me.CIPrimaryObject Is Me.GridComprasEfectivo Then
         e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPEfectivo, FilterType.Numeric)
         e.Filter.Add("IDBancoPropio", FilterOperator.Equal, .AdvBancoPropio.Value, FilterType.Numeric)
-        e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.Numeric)
+        e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.String)
         e.Filter.Add("IDFactura", FilterOperator.GreaterThanOrEqual, .AdvAlbaranDesde.Value, FilterType.String)
         e.Filter.Add("IDFactura", FilterOperator.LessThanOrEqual, .AdvAlbaranHasta.Value, FilterType.String)
         e.Filter.Add("IDTipo", FilterOperator.Equal, .AdvTipoArticulo.Value, FilterType.Numeric)
@@ -236,7 +236,7 @@ Partial Public Class CIControlCaja
         e.Filter.Add("FechaAlbaran", FilterOperator.GreaterThanOrEqual, .ClbFechaDesde.Value, FilterType.Date)
         e.Filter.Add("FechaAlbaran", FilterOperator.LessThanOrEqual, .ClbFechaHasta.Value, FilterType.Date)
       ElseIf Me.CIPrimaryObject Is Me.GrdAlbAparcados Then
-        e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.Numeric)
+        e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.String)
         e.Filter.Add("IDAlbaran", FilterOperator.GreaterThanOrEqual, .AdvAlbaranDesde.Value, FilterType.String)
         e.Filter.Add("IDAlbaran", FilterOperator.LessThanOrEqual, .AdvAlbaranHasta.Value, FilterType.String)
         e.Filter.Add("FechaAlbaran", FilterOperator.GreaterThanOrEqual, .ClbFechaDesde.Value, FilterType.Date)
@@ -255,7 +255,7 @@ Partial Public Class CIControlCaja
           e.Filter.Add("IDFormaPago", FilterOperator.Different, Me.StrFPTarjeta, FilterType.Numeric)
         End If
         e.Filter.Add("IDBancoPropio", FilterOperator.Equal, .AdvBancoPropio.Value, FilterType.Numeric)
-        e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.Numeric)
+        e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.String)
         e.Filter.Add("IDAlbaran", FilterOperator.GreaterThanOrEqual, .AdvAlbaranDesde.Value, FilterType.String)
         e.Filter.Add("IDAlbaran", FilterOperator.LessThanOrEqual, .AdvAlbaranHasta.Value, FilterType.String)
         e.Filter.Add("IDTipo", FilterOperator.Equal, .AdvTipoArticulo.Value, FilterType.Numeric)

@@ -28,22 +28,34 @@
     ''' <summary>
     ''' The sales control opened from its menu row, its centre dialog answered as the seller does
     ''' (the shop TPV086, seller VEN086, 100 in the drawer, the till this machine proposes); a
-    ''' message it shows besides that dialog fails the test.
+    ''' message it shows besides that dialog fails the test. The user's own centres (the seeded CG01),
+    ''' which would fix the dialog's centre, are set aside while it opens.
     ''' </summary>
     Public Shared Function AbrirControlDeVentas() As Cyrinex.Expertis.Engine.UI.SimpleMnto
+        Dim centros As New UsuarioCentroGestion
+        Dim propios As DataTable = centros.Filter(New GuidFilterItem("IDUsuario", Cyrinex.Expertis.Engine.UI.ExpertisApp.Token.UserID))
+        centros.Delete(propios.Copy())
         Dim form As System.Windows.Forms.Form = Nothing
-        Dim textos As List(Of String) = Pantallas.Responder(Sub() form = ShellSession.OpenProgram("TPVGV"),
-            Function(f As System.Windows.Forms.Form, texto As String)
-                If TypeOf f Is Cyrinex.Expertis.Application.ERP.ControlCaja.frmSeleccionCentroGestion Then
-                    Dim centro As Cyrinex.Expertis.Engine.UI.AdvSearch = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(f, "AdvCentroGestion")
-                    If centro.Enabled Then centro.Value = "TPV086"
-                    Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(f, "AdvVendedor").Value = "VEN086"
-                    Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(f, "NtbSaldoInicialCaja").Value = 100
-                    Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(f, "btnAceptar").PerformClick()
-                    Return f.DialogResult
-                End If
-                Return System.Windows.Forms.DialogResult.OK
-            End Function)
+        Dim textos As List(Of String) = Nothing
+        Try
+            textos = Pantallas.Responder(Sub() form = ShellSession.OpenProgram("TPVGV"),
+                Function(f As System.Windows.Forms.Form, texto As String)
+                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.ControlCaja.frmSeleccionCentroGestion Then
+                        Dim centro As Cyrinex.Expertis.Engine.UI.AdvSearch = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(f, "AdvCentroGestion")
+                        If centro.Enabled Then centro.Value = "TPV086"
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(f, "AdvVendedor").Value = "VEN086"
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(f, "NtbSaldoInicialCaja").Value = 100
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(f, "btnAceptar").PerformClick()
+                        Return f.DialogResult
+                    End If
+                    Return System.Windows.Forms.DialogResult.OK
+                End Function)
+        Finally
+            For Each r As DataRow In propios.Rows
+                r.SetAdded()
+            Next
+            centros.Update(propios)
+        End Try
         Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
         Return DirectCast(form, Cyrinex.Expertis.Engine.UI.SimpleMnto)
     End Function

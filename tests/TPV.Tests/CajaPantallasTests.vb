@@ -111,6 +111,9 @@ Imports Cyrinex.Expertis.Engine.UI
 
     <Test()> Public Sub ControlDeCajaMuestraLasVentasEnEfectivo()
         Dim form As System.Windows.Forms.Form = Pantallas.Abrir("TPVCONTROL")
+        ' It opens on the user's own centre (the seeded CG01); the shop's is asked for.
+        Ayudas.Valor(form, "AdvCentroGestion", "TPV086")
+        Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
         Dim grid As Grid = Pantallas.Campo(Of Grid)(form, "GridVentasEfectivo")
         CollectionAssert.Contains(Pantallas.Columna(grid, "NAlbaran"), "TK019-1")
     End Sub
