@@ -16,7 +16,9 @@ Partial Public Class Integracion
         Dim obra As BusinessHelper = BusinessHelper.CreateBusinessObject("ObraCabecera")
         Dim dtObra As DataTable = obra.AddNewForm()
         Dim drObra As DataRow = dtObra.Rows(0)
+        ' The item's code is the project's number: the counter of the user's centre doesn't renumber it.
         drObra("NObra") = IDArticulo
+        drObra("IDContador") = DBNull.Value
         drObra("DescObra") = dtArticulo.Rows(0)("DescArticulo")
         If Length(drObra("FechaInicio")) = 0 Then drObra("FechaInicio") = Date.Today
         obra.Update(dtObra)
