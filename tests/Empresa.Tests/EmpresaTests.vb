@@ -35,4 +35,18 @@
             Pantallas.Cerrar()
         End Try
     End Sub
+    ' CIEMPRESAS' "Abrir Cuenta" opens the company of the grid's row in MNTEMPRESA (issue 55).
+    <Test()> Public Sub AbrirCuentaAbreLaEmpresaDeLaFila()
+        Try
+            Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIEMPRESAS"), CIMnto)
+            Pantallas.SinMensajes(Sub() form.Execute())
+            form.Grid.Row = Pantallas.Fila(form.Grid, "IDEmpresa", "EMP260001")
+            Dim abrir As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Cuenta")
+            Pantallas.SinMensajes(Sub() abrir.ActionSub.Invoke())
+            Dim empresa As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTEMPRESA")
+            Assert.AreEqual("EMP260001", CStr(empresa.CurrentRow("IDEmpresa")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
 End Class
