@@ -273,6 +273,7 @@ ALTER TABLE "tbRHAgrupacionTripartitaSesion" ADD COLUMN IF NOT EXISTS "Horario" 
 ALTER TABLE "tbRHEmpresa" ADD COLUMN IF NOT EXISTS "Agrupacion" varchar(300);
 ALTER TABLE "tbRHEmpresa" ADD COLUMN IF NOT EXISTS "IDFactor" varchar(300);
 ALTER TABLE "tbRHEncuesta" ADD COLUMN IF NOT EXISTS "Tipo" integer;
+ALTER TABLE "tbRHEncuestaRespuestas" ADD COLUMN IF NOT EXISTS "Texto" text;
 ALTER TABLE "tbRHEvalAgrup" ADD COLUMN IF NOT EXISTS "MostrarAgrupacion1" boolean;
 ALTER TABLE "tbRHEvalAgrup" ADD COLUMN IF NOT EXISTS "MostrarAgrupacion2" boolean;
 ALTER TABLE "tbRHEvalAgrup" ADD COLUMN IF NOT EXISTS "MostrarAgrupacion3" boolean;
@@ -406,8 +407,8 @@ CREATE OR REPLACE VIEW "vMntoRHAccionFormativaEncuesta" AS
       FROM "tbRHEncuestaRespuestas" t JOIN "tbRHEncuesta" e ON e."IDEncuesta" = t."IDEncuesta";
 
 CREATE OR REPLACE VIEW "vMntoRHAccionParticipante" AS
-    SELECT t.*
-      FROM "tbRHAccionFormacionParticipante" t;
+    SELECT t.*, o."DescOperario"
+      FROM "tbRHAccionFormacionParticipante" t LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = t."IDOperario";
 
 CREATE OR REPLACE VIEW "vMntoRHAgrupacionTripartita" AS
     SELECT t.*
