@@ -153,12 +153,27 @@ CREATE OR REPLACE VIEW "VFrmEstadisticaArtFactVentaA" AS
       FROM "tbFacturaVentaLinea" l
       JOIN "tbFacturaVentaCabecera" c ON c."IDFactura" = l."IDFactura"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
--- What each customer was invoiced of each article, by invoice date, in currency A.
+-- What each customer was invoiced, line by line, in its month in currency A (SEnero .. SDiciembre, STotal;
+-- SImpTotalA, SImpTotalB: the amount in each currency), with the fields it is filtered by under the names
+-- of the screen's layout (MFechaFactura, MIDTipo, ...).
 CREATE OR REPLACE VIEW "VFrmEstadisticaClteFactVentaA" AS
-    SELECT c."IDCliente", cl."DescCliente", cl."IDZona", cl."IDPais", l."IDArticulo", a."IDTipo", a."IDFamilia", c."FechaFactura",
-           sum(l."Cantidad") AS "Cantidad", sum(coalesce(l."ImporteA", l."Importe")) AS "Importe"
+    SELECT c."IDCliente", cl."RazonSocial", c."FechaFactura" AS "MFechaFactura", a."IDTipo" AS "MIDTipo", a."IDFamilia" AS "MIDFamilia",
+           l."IDArticulo" AS "MIdArticulo", l."IDArticulo" AS "MIDArticulo2", c."IDCliente" AS "MIdCliente2",
+           CASE WHEN extract(month FROM c."FechaFactura") = 1 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SEnero",
+           CASE WHEN extract(month FROM c."FechaFactura") = 2 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SFebrero",
+           CASE WHEN extract(month FROM c."FechaFactura") = 3 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SMarzo",
+           CASE WHEN extract(month FROM c."FechaFactura") = 4 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SAbril",
+           CASE WHEN extract(month FROM c."FechaFactura") = 5 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SMayo",
+           CASE WHEN extract(month FROM c."FechaFactura") = 6 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SJunio",
+           CASE WHEN extract(month FROM c."FechaFactura") = 7 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SJulio",
+           CASE WHEN extract(month FROM c."FechaFactura") = 8 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SAgosto",
+           CASE WHEN extract(month FROM c."FechaFactura") = 9 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SSeptiembre",
+           CASE WHEN extract(month FROM c."FechaFactura") = 10 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SOctubre",
+           CASE WHEN extract(month FROM c."FechaFactura") = 11 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SNoviembre",
+           CASE WHEN extract(month FROM c."FechaFactura") = 12 THEN coalesce(l."ImporteA", l."Importe") ELSE 0 END AS "SDiciembre",
+           coalesce(l."ImporteA", l."Importe") AS "STotal", coalesce(l."ImporteA", l."Importe") AS "SImpTotalA",
+           coalesce(l."ImporteB", l."Importe") AS "SImpTotalB"
       FROM "tbFacturaVentaLinea" l
       JOIN "tbFacturaVentaCabecera" c ON c."IDFactura" = l."IDFactura"
       LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
-      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
-     GROUP BY c."IDCliente", cl."DescCliente", cl."IDZona", cl."IDPais", l."IDArticulo", a."IDTipo", a."IDFamilia", c."FechaFactura";
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
