@@ -246,5 +246,5 @@ JOIN "tbFacturaVentaCabecera" f ON f."IDFactura" = fl."IDFactura";
 
 -- The items whose loyalty points follow their standard price.
 CREATE VIEW "vCIPuntoFidelizacionTPV" AS
-SELECT a."IDArticulo", a."DescArticulo", a."PrecioEstandarA", a."PuntosMarketing"
+SELECT a."IDArticulo", a."DescArticulo", a."PrecioEstandarA", a."PuntosMarketing", a."IDTipo", a."IDFamilia", a."IDSubfamilia"
 FROM "tbMaestroArticulo" a;
