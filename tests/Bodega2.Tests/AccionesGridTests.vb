@@ -8,8 +8,7 @@ Partial Public Class BodegaMaestrosTests
             Dim costes As CIMnto = DirectCast(Pantallas.Abrir("BDGCICOSTEESTANCIAHIST"), CIMnto)
             Pantallas.SinMensajes(Sub() Pantallas.Comando(costes, "ExecuteQuery"))
             costes.Grid.Row = Pantallas.Fila(costes.Grid, "IDNave", "N095")
-            Dim ver = costes.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Ver Coste del Vino Detallado").ActionSub
-            Pantallas.SinMensajes(Sub() ver.Invoke())
+            Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(costes.Grid, "Ver Coste del Vino Detallado").Invoke())
             Dim desglose As SimpleMnto = Application.OpenForms.OfType(Of SimpleMnto)().First(Function(f) f.GetType().Name = "frmDesgloseCostes")
             Assert.AreEqual(New Guid("c0940000-0000-0000-0000-000000000002"), CType(desglose.CurrentRow("IDVino"), Guid))
 
@@ -17,8 +16,7 @@ Partial Public Class BodegaMaestrosTests
             Pantallas.SinMensajes(Sub() cuaderno.NavigateToPrimaryKey(New Object() {New Guid("00800000-0000-0000-0000-0000000000c1")}))
             Dim parcelas As Grid = Pantallas.Control(Of Grid)(cuaderno, "GridFincasSigpac")
             parcelas.Row = Pantallas.Fila(parcelas, "CFinca", "F008-1")
-            Dim abrir = parcelas.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Finca Sigpac").ActionSub
-            Pantallas.SinMensajes(Sub() abrir.Invoke())
+            Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(parcelas, "Abrir Finca Sigpac").Invoke())
             Dim finca As SimpleMnto = Application.OpenForms.OfType(Of SimpleMnto)().First(Function(f) f.GetType().Name = "BdgFinca")
             Assert.AreEqual("F008-1", CStr(finca.CurrentRow("CFinca")))
         Finally

@@ -69,7 +69,7 @@ Partial Public Class BodegaMaestrosTests
             form.Grid.Row = Pantallas.Fila(form.Grid, "IDComponente", "B080-2024")
             Dim abrir As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Codificación")
             Pantallas.SinMensajes(Sub() abrir.ActionSub.Invoke())
-            Dim codificacion As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTOCODART")
+            Dim codificacion As SimpleMnto = Pantallas.Abierto(Of SimpleMnto)("MNTOCODART")
             Assert.AreEqual("C080", codificacion.CurrentRow("IDCodigo"))
         Finally
             Pantallas.Cerrar()

@@ -224,9 +224,9 @@
             Application.DoEvents()
             CollectionAssert.AreEqual(New String() {"INC000900"}, Campo(form.Grid, "IDIncidencia"), String.Join(" / ", Dialogos))
             form.Grid.Row = 0
-            form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Incidencias Proveedor").ActionSub.Invoke()
+            Pantallas.AccionDeRejilla(form.Grid, "Abrir Incidencias Proveedor").Invoke()
             Application.DoEvents()
-            Dim incidencia As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MCINCEXT")
+            Dim incidencia As SimpleMnto = Pantallas.Abierto(Of SimpleMnto)("MCINCEXT")
             Assert.AreEqual("INC000900", CStr(incidencia.CurrentRow("IDIncidencia")), String.Join(" / ", Dialogos))
         Finally
             ShellSession.CloseForms()

@@ -29,7 +29,7 @@
             Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("VENDEDOR"), SimpleMnto)
             Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"VEN01"}))
             CollectionAssert.IsEmpty(Pantallas.Accion(form, "Abrir Calendario Vendedor", Function(f, t) DialogResult.OK))
-            Dim calendario As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "CALVEND")
+            Dim calendario As FormBase = Pantallas.Abierto(Of FormBase)("CALVEND")
             Assert.AreEqual("VEN01", CStr(Pantallas.Campo(Of AdvSearch)(calendario, "AdvIDOperario").Value))
         Finally
             Pantallas.Cerrar()
@@ -41,9 +41,8 @@
             Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIEMPRESAS"), CIMnto)
             Pantallas.SinMensajes(Sub() form.Execute())
             form.Grid.Row = Pantallas.Fila(form.Grid, "IDEmpresa", "EMP260001")
-            Dim abrir As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Cuenta")
-            Pantallas.SinMensajes(Sub() abrir.ActionSub.Invoke())
-            Dim empresa As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTEMPRESA")
+            Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(form.Grid, "Abrir Cuenta").Invoke())
+            Dim empresa As SimpleMnto = Pantallas.Abierto(Of SimpleMnto)("MNTEMPRESA")
             Assert.AreEqual("EMP260001", CStr(empresa.CurrentRow("IDEmpresa")))
         Finally
             Pantallas.Cerrar()

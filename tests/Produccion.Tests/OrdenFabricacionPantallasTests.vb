@@ -173,10 +173,10 @@
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
             CollectionAssert.IsEmpty(Pantallas.Accion(form, "Generar control de proceso", Function(f, t) System.Windows.Forms.DialogResult.OK))
-            Dim control As Cyrinex.Expertis.Engine.UI.SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MNTOCTRLPRO")
+            Dim control As Cyrinex.Expertis.Engine.UI.SimpleMnto = Pantallas.Abierto(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)("MNTOCTRLPRO")
             Assert.AreEqual(IDOrden, CInt(control.CurrentRow("IDOrden")))
             Pantallas.Accion(form, "Generación OF Componentes.", Function(f, t) System.Windows.Forms.DialogResult.OK)
-            Dim componentes As Cyrinex.Expertis.Engine.UI.CIMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.CIMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "GENOFCOMP")
+            Dim componentes As Cyrinex.Expertis.Engine.UI.CIMnto = Pantallas.Abierto(Of Cyrinex.Expertis.Engine.UI.CIMnto)("GENOFCOMP")
             Assert.AreEqual("OF045-0001", Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(componentes, "AdvNOrden").Text)
         Finally
             Pantallas.Cerrar()
@@ -190,13 +190,12 @@
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
             incidencias = BusinessHelper.CreateBusinessObject("IncidenciaInterna")
-            Dim a As Cyrinex.Expertis.Engine.UI.Action = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "grxOperaciones").Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Generar Incidencia")
-            CollectionAssert.IsEmpty(Pantallas.Responder(Sub() a.ActionSub.Invoke()))
+            CollectionAssert.IsEmpty(Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "grxOperaciones"), "Generar Incidencia").Invoke()))
             generada = incidencias.Filter(New NumberFilterItem("IDOrdenRuta", 990452))
             Assert.AreEqual(1, generada.Rows.Count)
             StringAssert.StartsWith("NCI", CStr(generada.Rows(0)("IDIncidencia")))
             Assert.AreEqual(generada.Rows(0)("IDIncidencia"), New OrdenRuta().SelOnPrimaryKey(990452).Rows(0)("IDIncidencia"))
-            Dim abierta As Cyrinex.Expertis.Engine.UI.SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MCINCINT")
+            Dim abierta As Cyrinex.Expertis.Engine.UI.SimpleMnto = Pantallas.Abierto(Of Cyrinex.Expertis.Engine.UI.SimpleMnto)("MCINCINT")
             Assert.AreEqual(generada.Rows(0)("IDIncidencia"), abierta.CurrentRow("IDIncidencia"))
         Finally
             Pantallas.Cerrar()

@@ -43,8 +43,7 @@ Imports Janus.Windows.GridEX
         grid.Row = 0
         Dim numero As String = CStr(New BE.DataEngine().Filter("vSIIFBI", New StringFilterItem("ID", CStr(grid.GetValue("ID")))).Rows(0)("NumSerieFacturaEmisor"))
         Dim xml As String = Nothing
-        Dim accion As Cyrinex.Expertis.Engine.UI.Action = grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = General.cnACCION_VISUALIZAR_DATOS_BAJA)
-        Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
+        Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(grid, General.cnACCION_VISUALIZAR_DATOS_BAJA).Invoke(),
             Function(f As Form, texto As String)
                 If TypeOf f Is frmVisorXML Then xml = Pantallas.Control(Of RichTextBox)(f, "rtxtTexto").Text
                 Return DialogResult.OK
@@ -82,7 +81,7 @@ Imports Janus.Windows.GridEX
     <Test()> Public Sub LaConsultaDeBienesInversionAbreLasConsultasSIIEnSuPestana()
         Dim form As FormBase = DirectCast(Pantallas.Abrir("CISIIBIENESINV"), FormBase)
         CollectionAssert.IsEmpty(Pantallas.Accion(form, "Consulta Bienes Inversión SII(Hacienda)", Function(f, t) DialogResult.OK))
-        Dim consulta As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "CISIIESTADOS")
+        Dim consulta As FormBase = Pantallas.Abierto(Of FormBase)("CISIIESTADOS")
         Assert.AreEqual("TabPageFacturasInversion", DirectCast(consulta, CIConsultasSII).TabLibrosRegistro.SelectedTab.Key)
     End Sub
 

@@ -95,6 +95,16 @@ Public NotInheritable Class Pantallas
         Return Responder(Sub() a.ActionSub.Invoke(), respuesta)
     End Function
 
+    ''' <summary>A grid's action by its name, as its context menu lists it.</summary>
+    Public Shared Function AccionDeRejilla(ByVal grid As Grid, ByVal nombre As String) As ActionProcedure
+        Return grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = nombre).ActionSub
+    End Function
+
+    ''' <summary>The one screen of this program open in the Shell.</summary>
+    Public Shared Function Abierto(Of T As FormBase)(ByVal [alias] As String) As T
+        Return ShellSession.Shell.MdiChildren.OfType(Of T)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = [alias])
+    End Function
+
     ''' <summary>Ticks the row of a query whose column has this value.</summary>
     Public Shared Sub Marcar(ByVal form As CIMnto, ByVal clave As String, ByVal valor As String)
         form.CheckRecord(Fila(form.Grid, clave, valor))

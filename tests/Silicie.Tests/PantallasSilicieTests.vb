@@ -182,9 +182,8 @@
             Try
                 Dim form As CIMnto = Consultar(c(0))
                 form.Grid.Row = Pantallas.Fila(form.Grid, c(2), c(3))
-                Dim abrir = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = c(1)).ActionSub
-                Pantallas.SinMensajes(Sub() abrir.Invoke())
-                Dim maestro As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = c(4))
+                Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(form.Grid, c(1)).Invoke())
+                Dim maestro As FormBase = Pantallas.Abierto(Of FormBase)(c(4))
                 If TypeOf maestro Is SimpleMnto Then
                     Assert.AreEqual(c(3), CStr(DirectCast(maestro, SimpleMnto).CurrentRow(c(2))), c(4))
                 Else

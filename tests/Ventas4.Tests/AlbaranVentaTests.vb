@@ -135,9 +135,8 @@
         Dim form As CIMnto = DirectCast(Pantallas.Abrir("CISEGARTV"), CIMnto)
         Pantallas.SinMensajes(Sub() form.Execute())
         form.Grid.Row = Pantallas.Fila(form.Grid, "IDLineaAlbaran", "990023")
-        Dim ver As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Ver Cliente")
-        Pantallas.SinMensajes(Sub() ver.ActionSub.Invoke())
-        Dim cliente As SimpleMnto = ShellSession.Shell.MdiChildren.OfType(Of SimpleMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MCLIENTE")
+        Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(form.Grid, "Ver Cliente").Invoke())
+        Dim cliente As SimpleMnto = Pantallas.Abierto(Of SimpleMnto)("MCLIENTE")
         Assert.AreEqual("V002CLI", CStr(cliente.CurrentRow("IDCliente")))
     End Sub
 
@@ -167,7 +166,7 @@
             form.Grid.Row = Pantallas.Fila(form.Grid, "IDAlbaran", CStr(IDAlbaran))
             Dim abrir As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Abrir Transportista")
             Pantallas.SinMensajes(Sub() abrir.ActionSub.Invoke())
-            Dim formas As GridMnto = ShellSession.Shell.MdiChildren.OfType(Of GridMnto)().Single(Function(f) f.ProgramInfo IsNot Nothing AndAlso f.ProgramInfo.Alias = "MFE")
+            Dim formas As GridMnto = Pantallas.Abierto(Of GridMnto)("MFE")
             CollectionAssert.Contains(Pantallas.Columna(formas.Grid, "IDFormaEnvio"), "PRO")
         Finally
             Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = NULL WHERE IDAlbaran = 990021")
