@@ -88,4 +88,23 @@ INSERT INTO standin.name_case SELECT lname, name FROM standin_system.name_case O
 SQL
 load_dir $APPDB app/procedures
 load_dir $APPDB app/seed
+# The autonumeric counter (xautonumerico_seq, AdminData.GetAutoNumeric) starts past every integer key
+# that the seeds give by hand, so that the keys it gives meet no seeded row.
+own_sql $APPDB <<'SQL'
+DO $$
+DECLARE r record; m bigint; top bigint := 0;
+BEGIN
+    FOR r IN SELECT DISTINCT c.oid::regclass AS tbl, a.attname AS col
+             FROM pg_index i JOIN pg_class c ON c.oid = i.indrelid
+             JOIN pg_namespace n ON n.oid = c.relnamespace AND n.nspname = 'public'
+             JOIN pg_attribute a ON a.attrelid = c.oid AND a.attnum = ANY (i.indkey)
+             WHERE (i.indisprimary OR i.indisunique) AND a.atttypid IN ('int4'::regtype, 'int8'::regtype)
+    LOOP
+        EXECUTE format('SELECT max(%I) FROM %s', r.col, r.tbl) INTO m;
+        top := greatest(top, coalesce(m, 0));
+    END LOOP;
+    PERFORM setval('xautonumerico_seq', greatest(top, (SELECT last_value FROM xautonumerico_seq)));
+END
+$$;
+SQL
 echo "done: $SYSDB and $APPDB on localhost (role $ROLE)"
