@@ -859,14 +859,26 @@ CREATE OR REPLACE VIEW "vCIRHAltasServicioMedico" AS
 CREATE OR REPLACE VIEW "vCIRHBajasServicioMedico" AS
     SELECT * FROM "vCIRHAltasServicioMedico" WHERE "FechaBaja" IS NOT NULL;
 
+-- The sick leaves with the employee's company, section, disability and the Social Security contract
+-- type of the contract the employee had in that company when the leave began.
 CREATE OR REPLACE VIEW "vCIRHBajasIT" AS
-    SELECT i."IDOperarioIT", i."IDOperario", o."DescOperario", i."IDEmpresa", i."IDSeccion", i."IDTipoIT", t."DescTipoIT",
+    SELECT i."IDOperarioIT", i."IDOperario", o."DescOperario", i."IDEmpresa", em."DescEmpresa", i."IDSeccion", s."DescSeccion",
+           i."IDTipoIT", t."DescTipoIT", t."Color",
            i."FechaInicioIT", i."FechaFinIT", i."Abierta", i."Incidente",
            CASE WHEN o."IDDiscapacidad" IS NOT NULL THEN 1 ELSE 0 END AS "Estadistica",
-           (coalesce(i."FechaFinIT", current_date)::date - i."FechaInicioIT"::date + 1) AS "Dias"
+           o."IDDiscapacidad", d."DescDiscapacidad", c."IDContratoSS", ss."DescContratoSS",
+           (coalesce(i."FechaFinIT", current_date)::date - i."FechaInicioIT"::date + 1) AS "NumDias"
       FROM "tbRHOperarioIT" i
       JOIN "tbMaestroOperario" o ON o."IDOperario" = i."IDOperario"
-      LEFT JOIN "tbRHTipoIT" t ON t."IDTipoIT" = i."IDTipoIT";
+      LEFT JOIN "tbRHTipoIT" t ON t."IDTipoIT" = i."IDTipoIT"
+      LEFT JOIN "tbRHEmpresa" em ON em."IDEmpresa" = i."IDEmpresa"
+      LEFT JOIN "tbRHSeccion" s ON s."IDEmpresa" = i."IDEmpresa" AND s."IDSeccion" = i."IDSeccion"
+      LEFT JOIN "tbRHTipoDiscapacidad" d ON d."IDDiscapacidad" = o."IDDiscapacidad"
+      LEFT JOIN LATERAL (SELECT oc."IDContratoSS" FROM "tbRHOperarioContrato" oc
+                          WHERE oc."IDOperario" = i."IDOperario" AND oc."IDEmpresa" = i."IDEmpresa"
+                            AND oc."FechaInicio" <= i."FechaInicioIT"
+                          ORDER BY oc."FechaInicio" DESC LIMIT 1) c ON true
+      LEFT JOIN "tbRHContratoSS" ss ON ss."IDContratoSS" = c."IDContratoSS";
 
 CREATE OR REPLACE VIEW "vCIRHSustitucionesIT" AS
     SELECT b.*, b."IDOperario" AS "IDSustituto", (b."IDSustitucion" IS NOT NULL) AS "IT",
