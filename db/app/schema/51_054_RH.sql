@@ -941,9 +941,12 @@ CREATE OR REPLACE VIEW "vCIRHResumenAccionesFormativas" AS
      GROUP BY a."IdGrupoFormacion", a."Año";
 
 CREATE OR REPLACE VIEW "vCIRHConsultaEvaluaciones" AS
-    SELECT r.*, so."Evaluado" AS "Prevencion"
+    SELECT r.*, so."Evaluado" AS "Prevencion", so."Evaluado", e."DescEmpresa", s."DescSeccion", f."DescOficio"
       FROM "tbRHEvaluacionOficioRevision" r
-      LEFT JOIN "tbRHSeccionOficio" so ON so."IDEmpresa" = r."IDEmpresa" AND so."IDSeccion" = r."IDSeccion" AND so."IDOficio" = r."IDOficio";
+      LEFT JOIN "tbRHSeccionOficio" so ON so."IDEmpresa" = r."IDEmpresa" AND so."IDSeccion" = r."IDSeccion" AND so."IDOficio" = r."IDOficio"
+      LEFT JOIN "tbRHEmpresa" e ON e."IDEmpresa" = r."IDEmpresa"
+      LEFT JOIN "tbRHSeccion" s ON s."IDEmpresa" = r."IDEmpresa" AND s."IDSeccion" = r."IDSeccion"
+      LEFT JOIN "tbMaestroOficio" f ON f."IDOficio" = r."IDOficio";
 
 CREATE OR REPLACE VIEW "vCIRHPropuestasEvaluaciones" AS
     SELECT d.*, pr."IDPlantilla", so."IDEmpresa", so."IDSeccion", so."IDOficio", so."Evaluado" AS "Prevencion"
