@@ -902,8 +902,12 @@ CREATE OR REPLACE VIEW "vCIRHPartesPendientes" AS
      WHERE i."Abierta";
 
 CREATE OR REPLACE VIEW "vCIRHFinalizacionPeriodoPrueba" AS
-    SELECT b.*, b."FechaInicio" + coalesce(ss."DiasPrueba", 0) * interval '1 day' AS "FechaFinPPrueba"
+    SELECT b.*, b."FechaInicio" + coalesce(ss."DiasPrueba", 0) * interval '1 day' AS "FechaFinPPrueba",
+           e."DescEmpresa", o."Poblacion", o."IDDiscapacidad", d."DescDiscapacidad"
       FROM "vCIRHContratosBase" b LEFT JOIN "tbRHContratoSS" ss ON ss."IDContratoSS" = b."IDContratoSS"
+      LEFT JOIN "tbRHEmpresa" e ON e."IDEmpresa" = b."IDEmpresa"
+      JOIN "tbMaestroOperario" o ON o."IDOperario" = b."IDOperario"
+      LEFT JOIN "tbRHTipoDiscapacidad" d ON d."IDDiscapacidad" = o."IDDiscapacidad"
      WHERE b."Activo";
 
 CREATE OR REPLACE VIEW "vCIRHOperarioPermiso" AS
