@@ -223,6 +223,7 @@ CREATE TABLE "tbOperarioFoto" (
 
 -- Fields the screens show and edit on the tables of 082 and of the masters.
 ALTER TABLE "tbRHOperarioReconocimiento" ADD COLUMN IF NOT EXISTS "IDAptitud" varchar(25);
+ALTER TABLE "tbRHOperarioReconocimiento" ADD COLUMN IF NOT EXISTS "IDSeccion" varchar(25);
 ALTER TABLE "tbRHContratoSS" ADD COLUMN IF NOT EXISTS "DiasPrueba" integer;
 ALTER TABLE "tbRHAccionFormacion" ADD COLUMN IF NOT EXISTS "FechaInicioReal" timestamp;
 ALTER TABLE "tbRHAccionFormacion" ADD COLUMN IF NOT EXISTS "FechaFinReal" timestamp;
@@ -517,9 +518,10 @@ CREATE OR REPLACE VIEW "vMntoRHOperarioPatologia" AS
       LEFT JOIN "tbMaestroSeccion" j1 ON j1."IDSeccion" = t."IdSeccion";
 
 CREATE OR REPLACE VIEW "vMntoRHOperarioReconocimiento" AS
-    SELECT t.*, j0."DescEmpresa" AS "DescEmpresa"
+    SELECT t.*, j0."DescEmpresa" AS "DescEmpresa", j1."DescSeccion" AS "DescSeccion"
       FROM "tbRHOperarioReconocimiento" t
-      LEFT JOIN "tbRHEmpresa" j0 ON j0."IDEmpresa" = t."IDEmpresa";
+      LEFT JOIN "tbRHEmpresa" j0 ON j0."IDEmpresa" = t."IDEmpresa"
+      LEFT JOIN "tbRHSeccion" j1 ON j1."IDEmpresa" = t."IDEmpresa" AND j1."IDSeccion" = t."IDSeccion";
 
 CREATE OR REPLACE VIEW "vMntoRHOperarioSancion" AS
     SELECT t.*, j0."DescEmpresa" AS "DescEmpresa"
@@ -917,7 +919,9 @@ CREATE OR REPLACE VIEW "vCITrabajadoresPorCentro" AS
     SELECT * FROM "vCIRHContratosBase" WHERE "Activo";
 
 CREATE OR REPLACE VIEW "vCIRHReconocimientosMedicos" AS
-    SELECT r.*, o."DescOperario", b."IDSeccion", coalesce(b."Estadistica", 0) AS "Estadistica",
+    SELECT r."IDOperarioReconocimiento", r."IDOperario", r."IDEmpresa", r."IDTipoReconocimiento", r."Fecha", r."FechaProxima",
+           r."Apto", r."Confidencial", r."Observaciones", r."FechaCreacionAudi", r."FechaModificacionAudi", r."UsuarioAudi",
+           r."IDAptitud", o."DescOperario", coalesce(r."IDSeccion", b."IDSeccion") AS "IDSeccion", coalesce(b."Estadistica", 0) AS "Estadistica",
            extract(year FROM r."Fecha")::integer AS "Año", true AS "Reconocimiento"
       FROM "tbRHOperarioReconocimiento" r
       JOIN "tbMaestroOperario" o ON o."IDOperario" = r."IDOperario"
