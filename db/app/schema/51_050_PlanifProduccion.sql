@@ -93,9 +93,10 @@ CREATE VIEW "vPlanifCargaCentroMes" AS
      GROUP BY p."IDUsuario", p."IDCentro", p."Mes";
 CREATE VIEW "vCtlCIResumenPlanificacion" AS
     SELECT p."IDUsuario", p."IDCentro", c."DescCentro", p."Fecha" AS "FechaI", p."Fecha" AS "FechaF",
+           extract(year FROM p."Fecha")::integer AS "Año", p."Semana" % 100 AS "Semana", p."Mes" % 100 AS "Mes",
            coalesce(p."Capacidad", 0) AS "Capacidad", coalesce(p."CargaR", 0) AS "CargaR", coalesce(p."CargaP", 0) AS "CargaP",
-           coalesce(p."CargaR", 0) + coalesce(p."CargaP", 0) AS "Carga",
+           coalesce(p."CargaR", 0) + coalesce(p."CargaP", 0) AS "Carga", coalesce(p."ModR", 0) + coalesce(p."ModP", 0) AS "Mod",
            CASE WHEN coalesce(p."Capacidad", 0) = 0 THEN 0
-                ELSE round(((coalesce(p."CargaR", 0) + coalesce(p."CargaP", 0)) * 100 / p."Capacidad")::numeric, 2) END AS "PorcentajeCarga"
+                ELSE round(((coalesce(p."CargaR", 0) + coalesce(p."CargaP", 0)) * 100 / p."Capacidad")::numeric, 2) END AS "Saturacion"
       FROM "tbPrevisionCentro" p
       LEFT JOIN "tbMaestroCentro" c ON c."IDCentro" = p."IDCentro";
