@@ -31,6 +31,10 @@ CREATE TABLE "tbCfgFamiliaCaractConfig" (
     "Obligatoria" boolean DEFAULT false,
     "OrdenAplicacion" integer DEFAULT 0,
     "ValorPredeterminado" varchar(50),
+    "ValorMin" varchar(50),
+    "ValorMax" varchar(50),
+    "Nota" text,
+    "SignificativaArticulo" boolean DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -47,7 +51,7 @@ CREATE TABLE "tbCfgFamiliaCaracteristicaValor" (
     PRIMARY KEY ("IDFamiliaConfiguracion", "IDCaracteristica", "IDValor")
 );
 CREATE VIEW "vfrmMntoFamiliaConfigCaracteristicas" AS
-    SELECT f.*, c."DescCaracteristica", c."TipoCaracteristica", c."TipoDato", c."TipoValor"
+    SELECT f.*, c."DescCaracteristica", c."TipoCaracteristica", c."TipoDato", c."TipoValor", c."IDUdMedida"
       FROM "tbCfgFamiliaCaractConfig" f
       LEFT JOIN "tbMaestroCaracteristica" c ON c."IDCaracteristica" = f."IDCaracteristica";
 CREATE VIEW "vfrmMntoFamiliaConfigCaracteristicasValor" AS
