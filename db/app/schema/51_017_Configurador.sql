@@ -322,8 +322,14 @@ CREATE TABLE "tbCfgEvaluadorAccion" (
 CREATE VIEW "frmMntoEvaluadorCabecera" AS
     SELECT e.*, a."DescArticulo" FROM "tbcfgEvaluadorCabecera" e
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = e."IDArticuloConfigurable";
+-- ValorPredeterminado: the default the item's structure gives the characteristic on that line (the
+-- screen puts it back as the value of a row that a parent's value hides).
 CREATE VIEW "frmMntoEvaluadorCaracteristicas" AS
-    SELECT c.*, m."DescCaracteristica", m."IDUdMedida", m."Orden" AS "OrdenCaracteristica", f."Formula"
+    SELECT c.*, m."DescCaracteristica", m."IDUdMedida", m."Orden" AS "OrdenCaracteristica", f."Formula",
+           (SELECT s."ValorPredeterminado" FROM "tbCfgEstructuraCaracteristica" s
+             WHERE s."IDPadre" = c."IDArticuloConfigurable" AND s."IDEstrComp" IS NOT DISTINCT FROM c."IDEstrComp"
+               AND s."IDCaracteristica" = c."IDCaracteristica"
+             ORDER BY s."IDEstrCaracteristica" LIMIT 1) AS "ValorPredeterminado"
       FROM "tbCfgEvaluadorCaracteristica" c
       LEFT JOIN "tbMaestroCaracteristica" m ON m."IDCaracteristica" = c."IDCaracteristica"
       LEFT JOIN "tbCfgMaestroFormula" f ON f."IDFormula" = c."IDFormula";
