@@ -1,7 +1,8 @@
 ' 054 RH: the five consultations that did not open from their menu items (Recursos humanos): the
 ' seniority of the employees in a period, the operators' shifts of a month, the contracts per
 ' disability and sex and per age range worked out by their "Lanzar Cálculo" action, and the choice of
-' the people a survey goes to. One Shell session for the fixture.
+' the people a survey goes to; and the hours of an operator's calendar per month of a year. One Shell
+' session for the fixture.
 <TestFixture()> Public Class RHConsultasRhhTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -105,6 +106,45 @@
         Dim form As CIMnto = AbrirConsulta("CISELECCIONORIGENENCUESTA")
         Try
             CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDOperario"), "RH01")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The month's calendar of the fitter P49OPE (db/app/seed/52_049_PlanificadorRecursos.sql: 8 hours a
+    ''' weekday from a week ago for two months, 8 hours of holiday a weekend day of the week before today
+    ''' and of the week from today) for this year: each month's worked and holiday hours in its grid
+    ''' row and in the month boxes, and the year's totals.
+    ''' </summary>
+    <Test()> Public Sub ElCalendarioMesDaLasHorasTrabajadasYDeVacacionesDeCadaMes()
+        Dim meses() As String = Split("Enero Febrero Marzo Abril Mayo Junio Julio Agosto Septiembre Octubre Noviembre Diciembre")
+        Dim trabajadas(12) As Double, vacaciones(12) As Double
+        For i As Integer = -7 To 60
+            Dim d As Date = Today.AddDays(i)
+            If d.Year <> Today.Year Then Continue For
+            If d.DayOfWeek <> DayOfWeek.Saturday AndAlso d.DayOfWeek <> DayOfWeek.Sunday Then
+                trabajadas(d.Month) += 8
+            ElseIf i <= 6 Then
+                vacaciones(d.Month) += 8
+            End If
+        Next
+        Dim form As CIMnto = AbrirConsulta("CICALENDARIOMES")
+        Try
+            Pantallas.Control(Of AdvSearch)(form, "advOperario").Value = "P49OPE"
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboAnio").Value = Today.Year
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim fila As Janus.Windows.GridEX.GridEXRow = form.Grid.GetRow(Pantallas.Fila(form.Grid, "IDOperario", "P49OPE"))
+            For m As Integer = 1 To 12
+                Assert.AreEqual(trabajadas(m), CDbl(fila.Cells("ST" & meses(m - 1)).Value), "ST" & meses(m - 1))
+                Assert.AreEqual(vacaciones(m), CDbl(fila.Cells("SV" & meses(m - 1)).Value), "SV" & meses(m - 1))
+                Assert.AreEqual(trabajadas(m), CDbl(Pantallas.Control(Of NumericTextBox)(form, "ntbT" & meses(m - 1)).Value), "ntbT" & meses(m - 1))
+                Assert.AreEqual(vacaciones(m), CDbl(Pantallas.Control(Of NumericTextBox)(form, "ntbV" & meses(m - 1)).Value), "ntbV" & meses(m - 1))
+            Next
+            Assert.AreEqual(trabajadas.Sum(), CDbl(fila.Cells("STTotalLinea").Value))
+            Assert.AreEqual(vacaciones.Sum(), CDbl(fila.Cells("SVTotalLinea").Value))
+            Assert.AreEqual(trabajadas.Sum(), CDbl(Pantallas.Control(Of NumericTextBox)(form, "ntbTTotal").Value))
+            Assert.AreEqual(vacaciones.Sum(), CDbl(Pantallas.Control(Of NumericTextBox)(form, "ntbVTotal").Value))
         Finally
             ShellSession.CloseForms()
         End Try

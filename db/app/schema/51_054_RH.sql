@@ -975,9 +975,6 @@ CREATE OR REPLACE VIEW "vCPHorasOperarioAnual" AS
     SELECT cp."IDOperario", extract(year FROM cp."Fecha")::integer AS "Año", count(*) AS "Fichajes"
       FROM "tbControlPresencia" cp GROUP BY cp."IDOperario", extract(year FROM cp."Fecha");
 
-CREATE OR REPLACE VIEW "vCICalendarioAño" AS
-    SELECT * FROM "vCPHorasOperarioAnual";
-
 CREATE OR REPLACE VIEW "vRHCIGestionVacaciones" AS
     SELECT b."IDOperario", b."DescOperario", b."IDEmpresa", b."IDSeccion", o."IDCalendario", o."Texto"
       FROM "vCIRHContratosBase" b JOIN "tbMaestroOperario" o ON o."IDOperario" = b."IDOperario"
