@@ -48,4 +48,36 @@
             Pantallas.Cerrar()
         End Try
     End Sub
+    ' A town picked in the company's town search (its country and postal code, which narrow the search,
+    ' cleared first) fills its postal code, country and province, and a postal code picked in the
+    ' salesperson's search fills his town, country and province: the towns' search gives each town's
+    ' province (DescProvincia) (issue 61).
+    <Test()> Public Sub LaPoblacionElegidaDaCodigoPostalPaisYProvincia()
+        Try
+            Dim empresa As SimpleMnto = DirectCast(Pantallas.Abrir("MNTEMPRESA"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() empresa.NavigateToPrimaryKey(New Object() {"EMP260001"}))
+            For Each nombre As String In {"AdvPais", "advCodPostal"}
+                Dim campo As AdvSearch = Pantallas.Control(Of AdvSearch)(empresa, nombre)
+                campo.TextBox.Text = String.Empty
+                Pantallas.SinMensajes(Sub() Pantallas.Salir(campo))
+            Next
+            Dim poblacion As AdvSearch = Pantallas.Control(Of AdvSearch)(empresa, "advPoblacion")
+            poblacion.TextBox.Text = "Alcalá de Henares"
+            Pantallas.SinMensajes(Sub() Pantallas.Salir(poblacion))
+            Assert.AreEqual("28801", Pantallas.Control(Of AdvSearch)(empresa, "advCodPostal").Text)
+            Assert.AreEqual("ES", CStr(Pantallas.Control(Of AdvSearch)(empresa, "AdvPais").Value))
+            Assert.AreEqual("Madrid", Pantallas.Control(Of System.Windows.Forms.Control)(empresa, "txtProvincia").Text)
+
+            Dim vendedor As SimpleMnto = DirectCast(Pantallas.Abrir("VENDEDOR"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() vendedor.NavigateToPrimaryKey(New Object() {"VEN01"}))
+            Dim codPostal As AdvSearch = Pantallas.Control(Of AdvSearch)(vendedor, "advCodPostal")
+            codPostal.TextBox.Text = "48001"
+            Pantallas.SinMensajes(Sub() Pantallas.Salir(codPostal))
+            Assert.AreEqual("Bilbao", Pantallas.Control(Of AdvSearch)(vendedor, "advPoblacion").Text)
+            Assert.AreEqual("ES", Pantallas.Control(Of AdvSearch)(vendedor, "advIDPais").Text)
+            Assert.AreEqual("Bizkaia", Pantallas.Control(Of System.Windows.Forms.Control)(vendedor, "txtProvincia").Text)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
 End Class

@@ -33,3 +33,10 @@ CREATE VIEW "vMntoPoblacion" AS
     SELECT "CodPostal", "DescPoblacion", "IDPais", "IDProvincia", "Provincia", "FechaCreacionAudi",
            "FechaModificacionAudi", "UsuarioAudi"
     FROM "tbMaestroPoblacion";
+
+-- The towns' search (entity Poblacion's advanced search): each town with its province's name,
+-- or the town's own Provincia where no province row matches.
+CREATE VIEW "vPoblacion" AS
+    SELECT p.*, COALESCE(v."DescProvincia", p."Provincia") AS "DescProvincia"
+    FROM "tbMaestroPoblacion" p
+    LEFT JOIN "tbMaestroProvincia" v ON v."IDPais" = p."IDPais" AND v."IDProvincia" = p."IDProvincia";

@@ -6,3 +6,5 @@ SELECT standin.seed_entity('Poblacion', 'tbMaestroPoblacion', 'Cyrinex.Expertis.
                            'Expertis.Business.General', 'DescPoblacion', '{CodPostal,DescPoblacion}', '{Provincia,IDPais,IDProvincia}');
 SELECT standin.seed_program('Maestros', 'Generales', 'MPAIS', 'Países, provincias y poblaciones', 'Expertis.Application.ERP.Pais',
                             'Cyrinex.Expertis.Application.ERP.Pais.MntoPoblacionProvincia');
+-- The towns are searched in the view of the town with its province's name (DescProvincia).
+UPDATE xentity SET advancedsearchsql = 'vPoblacion' WHERE entidad = 'Poblacion' AND advancedsearchsql IS NULL;
