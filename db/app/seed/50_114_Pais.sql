@@ -8,5 +8,5 @@ INSERT INTO tbmaestroprovincia (idpais, idprovincia, descprovincia) VALUES
     ('ES', '28', 'Madrid'), ('ES', '48', 'Bizkaia');
 INSERT INTO tbmaestropoblacion (codpostal, descpoblacion, provincia, idpais, idprovincia) VALUES
     ('28001', 'Madrid', 'Madrid', 'ES', '28'), ('28801', 'Alcalá de Henares', 'Madrid', 'ES', '28'),
-    ('48001', 'Bilbao', 'Bizkaia', 'ES', '48')
+    ('48001', 'Bilbao', 'Bizkaia', 'ES', '48'), ('41001', 'Sevilla', 'Sevilla', 'ES', NULL)
 ON CONFLICT DO NOTHING;
