@@ -226,13 +226,13 @@ Partial Public Class CIControlCaja
         e.Filter.Add("FechaApunte", FilterOperator.GreaterThanOrEqual, .ClbFechaDesde.Value, FilterType.Date)
         e.Filter.Add("FechaApunte", FilterOperator.LessThanOrEqual, .ClbFechaHasta.Value, FilterType.Date)
       ElseIf Me.CIPrimaryObject Is Me.GridComprasEfectivo Then
-        e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPEfectivo, FilterType.Numeric)
-        e.Filter.Add("IDBancoPropio", FilterOperator.Equal, .AdvBancoPropio.Value, FilterType.Numeric)
+        e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPEfectivo, FilterType.String)
+        e.Filter.Add("IDBancoPropio", FilterOperator.Equal, .AdvBancoPropio.Value, FilterType.String)
         e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.String)
         e.Filter.Add("IDFactura", FilterOperator.GreaterThanOrEqual, .AdvAlbaranDesde.Value, FilterType.String)
         e.Filter.Add("IDFactura", FilterOperator.LessThanOrEqual, .AdvAlbaranHasta.Value, FilterType.String)
-        e.Filter.Add("IDTipo", FilterOperator.Equal, .AdvTipoArticulo.Value, FilterType.Numeric)
-        e.Filter.Add("IDFamilia", FilterOperator.Equal, .AdvFamiliaArticulo.Value, FilterType.Numeric)
+        e.Filter.Add("IDTipo", FilterOperator.Equal, .AdvTipoArticulo.Value, FilterType.String)
+        e.Filter.Add("IDFamilia", FilterOperator.Equal, .AdvFamiliaArticulo.Value, FilterType.String)
         e.Filter.Add("FechaAlbaran", FilterOperator.GreaterThanOrEqual, .ClbFechaDesde.Value, FilterType.Date)
         e.Filter.Add("FechaAlbaran", FilterOperator.LessThanOrEqual, .ClbFechaHasta.Value, FilterType.Date)
       ElseIf Me.CIPrimaryObject Is Me.GrdAlbAparcados Then
@@ -245,21 +245,21 @@ Partial Public Class CIControlCaja
         ' The three sales grids share the view vFrmMntoTPVGestionCajaVentas. Only the
         ' IDFormaPago condition tells them apart.
         If Me.CIPrimaryObject Is Me.GridVentasEfectivo Then
-          e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPEfectivo, FilterType.Numeric)
+          e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPEfectivo, FilterType.String)
         ElseIf Me.CIPrimaryObject Is Me.GridVentasTarjeta Then
-          e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPTarjeta, FilterType.Numeric)
+          e.Filter.Add("IDFormaPago", FilterOperator.Equal, Me.StrFPTarjeta, FilterType.String)
         ElseIf Me.CIPrimaryObject Is Me.GridOtrasVentas Then
           ' The two Different conditions exclude both the cash and the card payment forms,
           ' leaving every other form.
-          e.Filter.Add("IDFormaPago", FilterOperator.Different, Me.StrFPEfectivo, FilterType.Numeric)
-          e.Filter.Add("IDFormaPago", FilterOperator.Different, Me.StrFPTarjeta, FilterType.Numeric)
+          e.Filter.Add("IDFormaPago", FilterOperator.Different, Me.StrFPEfectivo, FilterType.String)
+          e.Filter.Add("IDFormaPago", FilterOperator.Different, Me.StrFPTarjeta, FilterType.String)
         End If
-        e.Filter.Add("IDBancoPropio", FilterOperator.Equal, .AdvBancoPropio.Value, FilterType.Numeric)
+        e.Filter.Add("IDBancoPropio", FilterOperator.Equal, .AdvBancoPropio.Value, FilterType.String)
         e.Filter.Add("IDCentroGestion", FilterOperator.Equal, .AdvCentroGestion.Value, FilterType.String)
         e.Filter.Add("IDAlbaran", FilterOperator.GreaterThanOrEqual, .AdvAlbaranDesde.Value, FilterType.String)
         e.Filter.Add("IDAlbaran", FilterOperator.LessThanOrEqual, .AdvAlbaranHasta.Value, FilterType.String)
-        e.Filter.Add("IDTipo", FilterOperator.Equal, .AdvTipoArticulo.Value, FilterType.Numeric)
-        e.Filter.Add("IDFamilia", FilterOperator.Equal, .AdvFamiliaArticulo.Value, FilterType.Numeric)
+        e.Filter.Add("IDTipo", FilterOperator.Equal, .AdvTipoArticulo.Value, FilterType.String)
+        e.Filter.Add("IDFamilia", FilterOperator.Equal, .AdvFamiliaArticulo.Value, FilterType.String)
         e.Filter.Add("FechaAlbaran", FilterOperator.GreaterThanOrEqual, .ClbFechaDesde.Value, FilterType.Date)
         e.Filter.Add("FechaAlbaran", FilterOperator.LessThanOrEqual, .ClbFechaHasta.Value, FilterType.Date)
       End If

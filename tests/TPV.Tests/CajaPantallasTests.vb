@@ -109,13 +109,31 @@ Imports Cyrinex.Expertis.Engine.UI
         CollectionAssert.Contains(Pantallas.Columna(grid, "IDAlbaran"), "190101")
     End Sub
 
-    <Test()> Public Sub ControlDeCajaMuestraLasVentasEnEfectivo()
+    ''' <summary>
+    ''' The cash control of the shop's day lists each ticket's lines under its payment method: the
+    ''' cash ticket TK019-1's under the cash sales, the card ticket TK019-2's under the card sales,
+    ''' neither under the other sales; the income box gives the cash ticket's total, and a family
+    ''' chosen in the filter narrows the lines.
+    ''' </summary>
+    <Test()> Public Sub ControlDeCajaListaLasLineasDeCadaFormaDePago()
         Dim form As System.Windows.Forms.Form = Pantallas.Abrir("TPVCONTROL")
         ' It opens on the user's own centre (the seeded CG01); the shop's is asked for.
         Ayudas.Valor(form, "AdvCentroGestion", "TPV086")
         Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
-        Dim grid As Grid = Pantallas.Campo(Of Grid)(form, "GridVentasEfectivo")
-        CollectionAssert.Contains(Pantallas.Columna(grid, "NAlbaran"), "TK019-1")
+        Assert.AreEqual(24.2, CDbl(Pantallas.Campo(Of NumericTextBox)(form, "NtbIngresosAlbaran").Value), 0.0001)
+        Dim tab As Janus.Windows.UI.Tab.UITab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITab)(form, "TabObras")
+        Dim lineas As Func(Of String, String, String()) =
+            Function(pagina As String, rejilla As String)
+                tab.SelectedTab = tab.TabPages(pagina)
+                Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+                Dim grid As Grid = Pantallas.Campo(Of Grid)(form, rejilla)
+                Return Pantallas.Columna(grid, "NAlbaran").Zip(Pantallas.Columna(grid, "IDArticulo"), Function(n, a) n & " " & a).Where(Function(l) l.StartsWith("TK019-")).OrderBy(Function(l) l).ToArray()
+            End Function
+        Assert.AreEqual(New String() {"TK019-1 CAJ019-CAM"}, lineas("TbVentas", "GridVentasEfectivo"))
+        Assert.AreEqual(New String() {"TK019-2 TAR-A1", "TK019-2 TAR-A2"}, lineas("TbVentasTarjeta", "GridVentasTarjeta"))
+        Assert.IsEmpty(lineas("TbOtrasVentas", "GridOtrasVentas"))
+        Ayudas.Valor(form, "AdvFamiliaArticulo", "TF2")
+        Assert.AreEqual(New String() {"TK019-2 TAR-A2"}, lineas("TbVentasTarjeta", "GridVentasTarjeta"))
     End Sub
 
     ''' <summary>A query opened from its menu item, answering Yes to running it without a filter.</summary>

@@ -421,6 +421,8 @@ CREATE TABLE IF NOT EXISTS "tbDiarioCaja" (
     "DescApunte" varchar(100),
     "Importe" double precision DEFAULT 0,
     "ImporteA" double precision DEFAULT 0,
+    "GeneraFactura" boolean DEFAULT false,
+    "Contabilizado" integer DEFAULT 0,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50)

@@ -35,10 +35,11 @@ CREATE VIEW "vFrmTPVFactRes" AS
     SELECT f.*
       FROM "tbFacturaVentaCabecera" f
      WHERE f."IDTPV" IS NOT NULL;
--- The tickets left parked (set aside unpaid) at the till.
+-- The tickets left parked (set aside unpaid) at the till, with their seller's name.
 CREATE VIEW "vFrmTPVAlbAparcados" AS
-    SELECT c.*
+    SELECT c.*, v."DescOperario" AS "DescVendedor"
       FROM "tbAlbaranVentaCabecera" c
+      LEFT JOIN "tbMaestroOperario" v ON v."IDOperario" = c."IDVendedor"
      WHERE c."IDTPV" IS NOT NULL AND c."Aparcado" = true;
 CREATE VIEW "vFrmTPVAlbAparcadosArqueo" AS
     SELECT c.*
@@ -60,17 +61,37 @@ CREATE VIEW "vfrmTPVMovCajaArqueo" AS
     SELECT d.*
       FROM "tbDiarioCaja" d;
 CREATE VIEW "vControlCajaMovimientos" AS
-    SELECT d.*
-      FROM "tbDiarioCaja" d;
--- The cash control's sales (CIControlCaja: one view, the grids told apart by payment method).
+    SELECT d.*, o."DescOperario", b."DescBancoPropio"
+      FROM "tbDiarioCaja" d
+      LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = d."IDOperario"
+      LEFT JOIN "tbMaestroBancoPropio" b ON b."IDBancoPropio" = d."IDBancoPropio";
+-- The cash control's sales (CIControlCaja: one view, the grids told apart by payment method):
+-- each line of the till's tickets, with its item's type and family and its share of the ticket's
+-- totals (by its amount, or even where the amounts are nil), so that the lines add up to them.
+ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "PVP" double precision DEFAULT 0;
+ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "ImportePVP" double precision DEFAULT 0;
 CREATE VIEW "vFrmMntoTPVGestionCajaVentas" AS
-    SELECT c.*
+    SELECT c."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDFormaPago", fp."DescFormaPago", c."Estado",
+           c."IDCentroGestion", c."IDCliente", c."IDBancoPropio", l."IDLineaAlbaran", l."IDArticulo", l."DescArticulo",
+           l."QServida", l."PVP", l."Dto1", l."ImportePVP", a."IDTipo", a."IDFamilia",
+           c."ImpTotal" * l."Parte" AS "ImpTotal", c."ImpTotalA" * l."Parte" AS "ImpTotalA", c."ImpTotalB" * l."Parte" AS "ImpTotalB"
       FROM "tbAlbaranVentaCabecera" c
+      JOIN (SELECT *, CASE WHEN sum("Importe") OVER w <> 0 THEN "Importe" / sum("Importe") OVER w ELSE 1.0 / count(*) OVER w END AS "Parte"
+              FROM "tbAlbaranVentaLinea" WINDOW w AS (PARTITION BY "IDAlbaran")) l ON l."IDAlbaran" = c."IDAlbaran"
+      LEFT JOIN "tbMaestroFormaPago" fp ON fp."IDFormaPago" = c."IDFormaPago"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
      WHERE c."IDTPV" IS NOT NULL AND c."Aparcado" = false;
--- The cash control's purchases: purchase invoices by payment method, dated as FechaAlbaran.
+-- The cash control's purchases: each line of the purchase invoices by payment method, dated as
+-- FechaAlbaran, with its share of the invoice's total as the sales' lines.
 CREATE VIEW "vfrmMntoTPVGestionCajaCompras" AS
-    SELECT f.*, f."FechaFactura" AS "FechaAlbaran", NULL::varchar(10) AS "IDBancoPropio"
-      FROM "tbFacturaCompraCabecera" f;
+    SELECT f."IDFactura", f."NFactura", f."FechaFactura" AS "FechaAlbaran", f."Estado", f."IDFormaPago", fp."DescFormaPago",
+           f."IDCentroGestion", NULL::varchar(10) AS "IDBancoPropio", l."IDLineaFactura", l."IDArticulo", l."DescArticulo",
+           l."Cantidad", l."Precio", l."Dto1", l."Importe", a."IDTipo", a."IDFamilia", f."ImpTotal" * l."Parte" AS "ImpTotal"
+      FROM "tbFacturaCompraCabecera" f
+      JOIN (SELECT *, CASE WHEN sum("Importe") OVER w <> 0 THEN "Importe" / sum("Importe") OVER w ELSE 1.0 / count(*) OVER w END AS "Parte"
+              FROM "tbFacturaCompraLinea" WINDOW w AS (PARTITION BY "IDFactura")) l ON l."IDFactura" = f."IDFactura"
+      LEFT JOIN "tbMaestroFormaPago" fp ON fp."IDFormaPago" = f."IDFormaPago"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
 -- The cash boxes (own banks kept as cash) the cash control filters by.
 CREATE VIEW "advCaja" AS
     SELECT b."IDBancoPropio", b."DescBancoPropio"

@@ -23,6 +23,18 @@ INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, idarticulo, descarti
 VALUES (190102, 190101, 'CAJ019-CAM', 'Camiseta', 'G019', 2, 10, 20);
 INSERT INTO tbalbaranventaformapago (idalbventaformapago, idalbaran, idformapago, importe, entregado)
 VALUES (190103, 190101, 'EF086', 24.2, 30);
+-- A card sale of the same till and day, of an item of each of the price lists' two families.
+INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, fechaalbaran, idcliente, idcentrogestion, idtpv, idvendedortpv,
+                                    ticket, aparcado, estado, imptotal, baseimponible, idformapago, idvendedor, iddireccion)
+VALUES (190111, 'TK019-2', CURRENT_DATE, 'TPV086CLI', 'TPV086', 'C019', 'VEN086', true, false, 0, 36.3, 30, 'TJ086', 'VEN086', 190001);
+INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idtipoiva, qservida, precio, importe)
+VALUES (190112, 190111, 'TAR-A1', 'Artículo de tarifa uno', 'T21', 1, 10, 10),
+       (190113, 190111, 'TAR-A2', 'Artículo de tarifa dos', 'T21', 1, 20, 20);
+INSERT INTO tbalbaranventaformapago (idalbventaformapago, idalbaran, idformapago, importe, entregado)
+VALUES (190114, 190111, 'TJ086', 36.3, 0);
+-- The cash control (CIControlCaja) tells the shop's cash and card sales apart by these methods.
+INSERT INTO tbparametro (idparametro, descparametro, valor) VALUES
+    ('FPEFECTIVO', 'Forma de pago en efectivo', 'EF086'), ('FPTARJETA', 'Forma de pago con tarjeta', 'TJ086');
 INSERT INTO tbtpvvale (idvale, idalbaran, importe, saldartotal, saldado, fechacreacionaudi)
 VALUES ('VL019-1', 190101, 15, false, false, CURRENT_DATE);
 INSERT INTO tbsolicitudtransferenciacabecera (idsolicitud, nsolicitud, fechasolicitud, idcentrogestionsolicitante, idcentrogestionsolicitado,
