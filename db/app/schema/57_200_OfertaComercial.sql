@@ -42,15 +42,30 @@ CREATE OR REPLACE VIEW "vFrmMntoOfertaComercialPrecio" AS
 CREATE OR REPLACE VIEW "vFrmMntoOfertaComercialDocumento" AS
     SELECT o.* FROM "tbOfertaComercialDocumento" o;
 
--- The quotes by the year of their date.
+-- The quotes by the year of their date: each quote of a customer and company, its amount (in
+-- currency A) under the month of its date ("1" .. "12") and in the year's total (Saldo).
 CREATE OR REPLACE VIEW "vCIOfertaComercialPorEjercicio" AS
     SELECT c."IDOfertaComercial", c."NumOferta", c."RevOferta", c."DescOfertaComercial", c."FechaOferta",
-           CAST(date_part('year', c."FechaOferta") AS integer) AS "Ano", c."IDEstadoOferta", e."DescEstado",
-           c."IDTipoOferta", c."IDCliente", cl."DescCliente", c."ImpOfertaVenta", c."ImpOfertaVentaA",
-           c."ImpCosteOferta", c."MargenOfertaTrabajo"
+           CAST(date_part('year', c."FechaOferta") AS integer) AS "Año", c."IDEstadoOferta", e."DescEstado",
+           c."IDTipoOferta", c."IDCliente", cl."DescCliente", c."IDEmpresa", em."DescEmpresa", c."ImpOfertaVenta", c."ImpOfertaVentaA",
+           c."ImpCosteOferta", c."MargenOfertaTrabajo",
+           CASE WHEN date_part('month', c."FechaOferta") = 1 THEN c."ImpOfertaVentaA" ELSE 0 END AS "1",
+           CASE WHEN date_part('month', c."FechaOferta") = 2 THEN c."ImpOfertaVentaA" ELSE 0 END AS "2",
+           CASE WHEN date_part('month', c."FechaOferta") = 3 THEN c."ImpOfertaVentaA" ELSE 0 END AS "3",
+           CASE WHEN date_part('month', c."FechaOferta") = 4 THEN c."ImpOfertaVentaA" ELSE 0 END AS "4",
+           CASE WHEN date_part('month', c."FechaOferta") = 5 THEN c."ImpOfertaVentaA" ELSE 0 END AS "5",
+           CASE WHEN date_part('month', c."FechaOferta") = 6 THEN c."ImpOfertaVentaA" ELSE 0 END AS "6",
+           CASE WHEN date_part('month', c."FechaOferta") = 7 THEN c."ImpOfertaVentaA" ELSE 0 END AS "7",
+           CASE WHEN date_part('month', c."FechaOferta") = 8 THEN c."ImpOfertaVentaA" ELSE 0 END AS "8",
+           CASE WHEN date_part('month', c."FechaOferta") = 9 THEN c."ImpOfertaVentaA" ELSE 0 END AS "9",
+           CASE WHEN date_part('month', c."FechaOferta") = 10 THEN c."ImpOfertaVentaA" ELSE 0 END AS "10",
+           CASE WHEN date_part('month', c."FechaOferta") = 11 THEN c."ImpOfertaVentaA" ELSE 0 END AS "11",
+           CASE WHEN date_part('month', c."FechaOferta") = 12 THEN c."ImpOfertaVentaA" ELSE 0 END AS "12",
+           c."ImpOfertaVentaA" AS "Saldo"
       FROM "tbOfertaComercialCabecera" c
       LEFT JOIN "tbOfertaComercialEstado" e ON e."IDEstado" = c."IDEstadoOferta"
-      LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente";
+      LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbMaestroEmpresa" em ON em."IDEmpresa" = c."IDEmpresa";
 
 -- The quotes' lines to treat: to launch as sales or purchases, or to update the customer with.
 CREATE OR REPLACE VIEW "vFrmOfertaComercialTratamiento" AS
