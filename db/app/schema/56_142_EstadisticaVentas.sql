@@ -79,33 +79,55 @@ CREATE OR REPLACE VIEW "vCtlCIFVUnidad" AS
       LEFT JOIN "tbMaestroUdMedida" ub ON ub."IDUdMedida" = ab."IDUdMedidaB";
 
 -- The delivery note lines in currency A (B), with the note's type (invoiceable or not), the
--- article's classification, the order and project they are for and their lot.
+-- article's classification, the line's discounts, the note's discount amount (ImpDtoA, under that
+-- name in currency B too, as the amounts), the order, project and work they are for and their lot;
+-- by lot (Lote): one row for each lot of the line, with its location and quantity.
 
 CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaA" AS
     SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCliente", cl."DescCliente",
            cl."IDGrupoCliente" AS "IDClienteGrupo", coalesce(cl."EmpresaGrupo", false) AS "EmpresaGrupo", c."IDTipoAlbaran",
            coalesce(ta."Facturable", true) AS "Facturable", l."IDArticulo", l."DescArticulo", a."IDTipo", a."IDFamilia",
-           l."QServida", l."Precio", coalesce(l."ImporteA", l."Importe") AS "Importe", coalesce(l."ImporteA", l."Importe") AS "ImporteTotal",
-           l."IDPedido", l."IDObra", l."IDTrabajo", l."Lote"
+           l."QServida", l."Precio", l."Dto1", l."Dto2", l."Dto3", coalesce(l."ImporteA", l."Importe") AS "Importe",
+           coalesce(c."ImpDtoA", c."ImpDto", 0) AS "ImpDtoA", coalesce(l."ImporteA", l."Importe") AS "ImporteTotal",
+           l."IDPedido", l."IDObra", o."NObra", l."IDTrabajo", t."CodTrabajo", l."Lote"
       FROM "tbAlbaranVentaLinea" l
       JOIN "tbAlbaranVentaCabecera" c ON c."IDAlbaran" = l."IDAlbaran"
       LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
       LEFT JOIN "tbMaestroTipoAlbaran" ta ON ta."IDTipoAlbaran" = c."IDTipoAlbaran"
-      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
-CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaLoteA" AS SELECT * FROM "VFrmEstadisticaAVDetalladaA";
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbObraCabecera" o ON o."IDObra" = l."IDObra"
+      LEFT JOIN "tbObraTrabajo" t ON t."IDTrabajo" = l."IDTrabajo";
+CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaLoteA" AS
+    SELECT d."IDLineaAlbaran", d."IDAlbaran", d."NAlbaran", d."FechaAlbaran", d."IDCliente", d."DescCliente", d."IDClienteGrupo",
+           d."EmpresaGrupo", d."IDTipoAlbaran", d."Facturable", d."IDArticulo", d."DescArticulo", d."IDTipo", d."IDFamilia",
+           d."QServida", d."Precio", d."Dto1", d."Dto2", d."Dto3", d."Importe", d."ImpDtoA", d."ImporteTotal", d."IDPedido",
+           d."IDObra", d."NObra", d."IDTrabajo", d."CodTrabajo",
+           coalesce(lo."Lote", d."Lote") AS "Lote", lo."Ubicacion" AS "LoteUbicacion", lo."Cantidad" AS "QLote"
+      FROM "VFrmEstadisticaAVDetalladaA" d
+      LEFT JOIN "tbAlbaranVentaLote" lo ON lo."IDLineaAlbaran" = d."IDLineaAlbaran";
 
 CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaB" AS
     SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCliente", cl."DescCliente",
            cl."IDGrupoCliente" AS "IDClienteGrupo", coalesce(cl."EmpresaGrupo", false) AS "EmpresaGrupo", c."IDTipoAlbaran",
            coalesce(ta."Facturable", true) AS "Facturable", l."IDArticulo", l."DescArticulo", a."IDTipo", a."IDFamilia",
-           l."QServida", l."Precio", coalesce(l."ImporteB", l."Importe") AS "Importe", coalesce(l."ImporteB", l."Importe") AS "ImporteTotal",
-           l."IDPedido", l."IDObra", l."IDTrabajo", l."Lote"
+           l."QServida", l."Precio", l."Dto1", l."Dto2", l."Dto3", coalesce(l."ImporteB", l."Importe") AS "Importe",
+           coalesce(c."ImpDtoB", c."ImpDto", 0) AS "ImpDtoA", coalesce(l."ImporteB", l."Importe") AS "ImporteTotal",
+           l."IDPedido", l."IDObra", o."NObra", l."IDTrabajo", t."CodTrabajo", l."Lote"
       FROM "tbAlbaranVentaLinea" l
       JOIN "tbAlbaranVentaCabecera" c ON c."IDAlbaran" = l."IDAlbaran"
       LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
       LEFT JOIN "tbMaestroTipoAlbaran" ta ON ta."IDTipoAlbaran" = c."IDTipoAlbaran"
-      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
-CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaLoteB" AS SELECT * FROM "VFrmEstadisticaAVDetalladaB";
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbObraCabecera" o ON o."IDObra" = l."IDObra"
+      LEFT JOIN "tbObraTrabajo" t ON t."IDTrabajo" = l."IDTrabajo";
+CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaLoteB" AS
+    SELECT d."IDLineaAlbaran", d."IDAlbaran", d."NAlbaran", d."FechaAlbaran", d."IDCliente", d."DescCliente", d."IDClienteGrupo",
+           d."EmpresaGrupo", d."IDTipoAlbaran", d."Facturable", d."IDArticulo", d."DescArticulo", d."IDTipo", d."IDFamilia",
+           d."QServida", d."Precio", d."Dto1", d."Dto2", d."Dto3", d."Importe", d."ImpDtoA", d."ImporteTotal", d."IDPedido",
+           d."IDObra", d."NObra", d."IDTrabajo", d."CodTrabajo",
+           coalesce(lo."Lote", d."Lote") AS "Lote", lo."Ubicacion" AS "LoteUbicacion", lo."Cantidad" AS "QLote"
+      FROM "VFrmEstadisticaAVDetalladaB" d
+      LEFT JOIN "tbAlbaranVentaLote" lo ON lo."IDLineaAlbaran" = d."IDLineaAlbaran";
 
 -- The delivery notes, their amounts in currency A (B), with the customer's classification and the
 -- note's type.
