@@ -52,9 +52,15 @@ CREATE VIEW "frmMntoIncidenciaInterna" AS
     FROM "tbIncidenciaInterna" i LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
 CREATE VIEW "vFrmIncidenciaProveedorAccion" AS SELECT t.* FROM "tbIncidenciaProveedorAccion" t;
 
--- The incident queries.
+-- The incident queries; the internal ones with their customer's name, their order's number and
+-- their article's type, family and subfamily.
 CREATE VIEW "VfrmCIIncidenciasProveedor" AS SELECT * FROM "frmMntoIncidenciaProveedor";
-CREATE VIEW "vfrmCIIncidenciasInternas" AS SELECT * FROM "frmMntoIncidenciaInterna";
+CREATE VIEW "vfrmCIIncidenciasInternas" AS
+  SELECT i.*, c."DescCliente", o."NOrden", a."IDTipo", a."IDFamilia", a."IDSubfamilia"
+    FROM "frmMntoIncidenciaInterna" i
+    LEFT JOIN "tbMaestroCliente" c ON c."IDCliente" = i."IDCliente"
+    LEFT JOIN "tbOrdenFabricacion" o ON o."IDOrden" = i."IDOrden"
+    LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
 
 -- The incidents' actions with their incident's date, article and supplier.
 CREATE VIEW "vCTLCIACProveedor" AS
