@@ -24,10 +24,10 @@ Public Class CIAACCProveedor
     End Sub
 
     Private Sub AplicarFiltros(ByRef e As QueryExecutingEventArgs)
-        e.Filter.Add("IDincidencia", FilterOperator.Equal, Me.AdvIncidencia.Value, FilterType.Numeric)
-        e.Filter.Add("IDresponsable", FilterOperator.Equal, Me.AdvResponsable.Value, FilterType.Numeric)
-        e.Filter.Add("IDresponsableCierre", FilterOperator.Equal, Me.AdvResponsableCierre.Value, FilterType.Numeric)
-        e.Filter.Add("IDTipoAccion", FilterOperator.Equal, Me.AdvTipoAccion.Value, FilterType.Numeric)
+        e.Filter.Add("IDincidencia", FilterOperator.Equal, Me.AdvIncidencia.Value, FilterType.String)
+        e.Filter.Add("IDresponsable", FilterOperator.Equal, Me.AdvResponsable.Value, FilterType.String)
+        e.Filter.Add("IDresponsableCierre", FilterOperator.Equal, Me.AdvResponsableCierre.Value, FilterType.String)
+        e.Filter.Add("IDTipoAccion", FilterOperator.Equal, Me.AdvTipoAccion.Value, FilterType.String)
         ' The from/to pairs form a range inclusive at both ends, and each bound is added on its
         ' own, so a range can be open on either side.
         e.Filter.Add("FechaAccion", FilterOperator.GreaterThanOrEqual, Me.ClbFechaAcDesde.Value, FilterType.Date)

@@ -62,12 +62,23 @@ CREATE VIEW "vfrmCIIncidenciasInternas" AS
     LEFT JOIN "tbOrdenFabricacion" o ON o."IDOrden" = i."IDOrden"
     LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
 
--- The incidents' actions with their incident's date, article and supplier.
+-- The actions' closing: who closed them and with what action.
+ALTER TABLE "tbIncidenciaProveedorAccion"
+    ADD COLUMN IF NOT EXISTS "IDResponsableCierre" varchar(10),
+    ADD COLUMN IF NOT EXISTS "DescAccionCierre" varchar(300);
+ALTER TABLE "tbIncidenciaInternaAccion"
+    ADD COLUMN IF NOT EXISTS "IDResponsableCierre" varchar(10),
+    ADD COLUMN IF NOT EXISTS "DescAccionCierre" varchar(300);
+
+-- The incidents' actions with their incident's date, description, responsible, article and
+-- supplier; the action's date is its planned one and its closing date the real one.
 CREATE VIEW "vCTLCIACProveedor" AS
-  SELECT t.*, i."FechaIncidencia", i."IDProveedor", i."DescProveedor", i."IDArticulo", i."DescArticulo", i."Cerrada"
+  SELECT t.*, t."FechaPrevista" AS "FechaAccion", t."FechaReal" AS "FechaAccionCierre", i."FechaIncidencia", i."DescIncidencia",
+         i."IDResponsable", i."IDProveedor", i."DescProveedor", i."IDArticulo", i."DescArticulo", i."Cerrada"
     FROM "tbIncidenciaProveedorAccion" t JOIN "frmMntoIncidenciaProveedor" i ON i."IDIncidencia" = t."IDIncidencia";
 CREATE VIEW "vCTLCIACInterna" AS
-  SELECT t.*, i."FechaIncidencia", i."IDArticulo", i."DescArticulo", i."Cerrada"
+  SELECT t.*, t."FechaPrevista" AS "FechaAccion", t."FechaReal" AS "FechaAccionCierre", t."FechaReal" AS "FechaCierre",
+         i."FechaIncidencia", i."DescIncidencia", i."IDResponsable", i."IDArticulo", i."DescArticulo", i."Cerrada"
     FROM "tbIncidenciaInternaAccion" t JOIN "frmMntoIncidenciaInterna" i ON i."IDIncidencia" = t."IDIncidencia";
 
 -- The delivery note lines the incidents are about, as their lookups list them: the purchase note's

@@ -10,14 +10,14 @@ INSERT INTO tbmaestroarticulo (idarticulo, descarticulo, gestionstock, gestionst
 VALUES ('CAL-VALV', 'Válvula de bola 1/2"', true, false, false, true) ON CONFLICT DO NOTHING;
 INSERT INTO tbincidenciaproveedor (idincidencia, fechaincidencia, idproveedor, idarticulo, idlocalizacion, tipoincidencia, iddemerito,
                                    qservida, qverificada, qrechazada, qpieza, preciopieza, qtiemposeleccion, precioseleccion,
-                                   qtiemporecuperacion, preciorecuperacion, otroscostes, costetransporte, descincidencia, cerrada)
+                                   qtiemporecuperacion, preciorecuperacion, otroscostes, costetransporte, descincidencia, cerrada, idresponsable)
 VALUES ('INC000900', '2026-02-10', 'CALPROV', 'CAL-VALV', 'ALM', 0, 5, 100, 50, 5, 4, 12.5, 2, 30, 1, 40, 10, 15,
-        'Válvulas con fuga', false) ON CONFLICT DO NOTHING;
+        'Válvulas con fuga', false, 'RCAL') ON CONFLICT DO NOTHING;
 INSERT INTO tbincidenciaproveedoraccion (idincidenciaaccion, idincidencia, idaccioncorrectora, descaccion, fechaprevista)
 VALUES (110001, 'INC000900', 'AC000900', 'Revisar el lote en origen', '2026-02-20') ON CONFLICT DO NOTHING;
 INSERT INTO tbincidenciainterna (idincidencia, fechaincidencia, idarticulo, idlocalizacion, qrecepcionada, qrechazada, qrecuperada,
-                                 qpieza, preciopieza, descincidencia, cerrada)
-VALUES ('NCI000901', '2026-02-12', 'CAL-VALV', 'ALM', 40, 4, 1, 3, 12.5, 'Válvulas rayadas en montaje', false) ON CONFLICT DO NOTHING;
+                                 qpieza, preciopieza, descincidencia, cerrada, idresponsable)
+VALUES ('NCI000901', '2026-02-12', 'CAL-VALV', 'ALM', 40, 4, 1, 3, 12.5, 'Válvulas rayadas en montaje', false, 'RCAL') ON CONFLICT DO NOTHING;
 INSERT INTO tbmaestrocriteriovaloracion (idcriterio, desccriterio, sistema, tipocriterio, factoraponderar)
 VALUES (901, 'Plazo de entrega', false, 1, 1) ON CONFLICT DO NOTHING;
 -- The valve's supplier reference and a reception plan line of it (a visual check by a sample).
@@ -88,6 +88,12 @@ INSERT INTO tbfacturaventalinea (idlineafactura, idfactura, idarticulo, descarti
 VALUES (110001, 110001, 'CAL-VALV', 'Válvula de bola', 1000, 20, 20000, 20000, 20000) ON CONFLICT DO NOTHING;
 INSERT INTO tbincidenciainterna (idincidencia, fechaincidencia, idarticulo, idcliente, qrecepcionada)
 VALUES ('NCI000902', '2026-03-20', 'CAL-VALV', 'CALCLI', 2) ON CONFLICT DO NOTHING;
+-- An action of each internal non-conformity: the first's, of its responsible RCAL, closed by RCAL.
+INSERT INTO tbincidenciainternaaccion (idincidenciaaccion, idincidencia, idaccioncorrectora, descaccion, fechaprevista, fechareal,
+                                       idresponsablecierre, descaccioncierre, estado)
+VALUES (110002, 'NCI000901', 'AC000901', 'Proteger las válvulas en el montaje', '2026-02-15', '2026-02-18', 'RCAL',
+        'Protectores puestos en la línea', 0),
+       (110003, 'NCI000902', 'AC000902', 'Revisar el embalaje', '2026-03-25', NULL, NULL, NULL, 0) ON CONFLICT DO NOTHING;
 
 -- The valve's quality assurance plan for the customer: a member of its team, an acceptance result
 -- and a planning element.
