@@ -76,8 +76,10 @@ SELECT f."IDFactura", f."NFactura", f."FechaFactura", f."IDCliente", f."CifClien
 CREATE OR REPLACE VIEW "vFichFacturasCompra" AS
 SELECT f."IDFactura", f."NFactura", f."SuFactura", f."FechaFactura", f."IDProveedor", f."CifProveedor", f."IDPais",
        f."TipoDocIdentidad", f."ClaveOperacion", f."TipoOperIntra", f."IDFacturaRectificada", f."BaseImponible",
-       f."ImpIVA", f."AñoDeclaracionIVA", f."NDeclaracionIVA"
-  FROM "tbFacturaCompraCabecera" f;
+       f."ImpIVA", f."AñoDeclaracionIVA", f."NDeclaracionIVA", p."RazonSocial", s."DescPais"
+  FROM "tbFacturaCompraCabecera" f
+  LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = f."IDProveedor"
+  LEFT JOIN "tbMaestroPais" s ON s."IDPais" = f."IDPais";
 
 CREATE OR REPLACE VIEW "vFichActualizarIVASCompraInversion" AS
 SELECT l."IDLineaFactura", l."IDFactura", f."NFactura", f."FechaFactura", f."IDProveedor", l."IDArticulo",
