@@ -44,9 +44,11 @@ CREATE TABLE "tbMaestroTipoLinea" (
 );
 
 -- A VAT type's other rates, its kind, its codes for e-invoices and tax agencies, its exemption
--- cause and its accounts (MntoTipoIva).
+-- cause and its accounts (MntoTipoIva); SinRepercutir marks the types charged to oneself, whose
+-- IVASinRepercutir the till takes for Factor (ControlVentas).
 ALTER TABLE "tbMaestroTipoIva" ADD COLUMN IF NOT EXISTS "IVAIntrastat" double precision DEFAULT 0;
 ALTER TABLE "tbMaestroTipoIva" ADD COLUMN IF NOT EXISTS "IVASinRepercutir" double precision DEFAULT 0;
+ALTER TABLE "tbMaestroTipoIva" ADD COLUMN IF NOT EXISTS "SinRepercutir" boolean DEFAULT false;
 ALTER TABLE "tbMaestroTipoIva" ADD COLUMN IF NOT EXISTS "Tipo" integer;
 ALTER TABLE "tbMaestroTipoIva" ADD COLUMN IF NOT EXISTS "CodigoFacturae" integer;
 ALTER TABLE "tbMaestroTipoIva" ADD COLUMN IF NOT EXISTS "TaxCode" integer;
