@@ -135,8 +135,13 @@ CREATE VIEW "vMntoEstadisticaPreventivo" AS
     LEFT JOIN "tbMaestroActivo" a ON a."IDActivo" = pa."IDActivo"
     LEFT JOIN "tbPreventivoLinea" l ON l."IDPreventivo" = pa."IDPreventivo";
 
--- The readings of the preventive counters.
-CREATE VIEW "vCIPreventivoContHist" AS SELECT h.* FROM "tbPreventivoContadorHist" h;
+-- The readings of the preventive counters, with their counter's description and reset mark and
+-- the name of the worker who took them.
+CREATE VIEW "vCIPreventivoContHist" AS
+  SELECT h.*, c."DescContadorPrev", c."Resetear", o."DescOperario"
+    FROM "tbPreventivoContadorHist" h
+    LEFT JOIN "tbPreventivoContador" c ON c."IDContadorPrev" = h."IDContadorPrev"
+    LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = h."IDOperario";
 
 -- The assets planned by a counter: the counter's last reading, the reading of the asset's last
 -- order of the plan (MedidaUltimaOT), the units run since (Diferencia) against the plan's interval,
