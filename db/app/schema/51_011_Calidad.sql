@@ -261,18 +261,21 @@ CREATE VIEW "vFrmAMFEEfecto" AS SELECT e.* FROM "tbAMFEEfecto" e;
 CREATE VIEW "vFrmAMFEMntoCausa" AS SELECT c.* FROM "tbAMFECausa" c;
 CREATE VIEW "vFrmAMFEControl" AS SELECT c.* FROM "tbAMFEControl" c;
 
--- The customers' claims (CINumeroIncidenciasCliente and its report): each internal non-conformity of
--- a customer with its date (the screen's filters), the customer, the article and the cause of the
--- rejection; one incident a row (NIncidencias 1), so the screen and the report count them.
+-- The customers' claims (CINumeroIncidenciasCliente and its report): the screen counts each
+-- customer's internal non-conformities of a date (TotIncidencias; the date and customer are its
+-- filters); the report takes each of them with its date, the customer, the article and the cause of
+-- the rejection, one incident a row (NIncidencias 1), and counts them.
 CREATE VIEW "vCIIncidenciaInternaInfo" AS
-  SELECT i."IDIncidencia", i."FechaIncidencia", i."IDCliente", c."DescCliente", 1 AS "NIncidencias",
-         i."QRecepcionada", i."QRechazada"
+  SELECT i."IDCliente", c."DescCliente", i."FechaIncidencia", count(*) AS "TotIncidencias"
     FROM "tbIncidenciaInterna" i LEFT JOIN "tbMaestroCliente" c ON c."IDCliente" = i."IDCliente"
-   WHERE i."IDCliente" IS NOT NULL;
+   WHERE i."IDCliente" IS NOT NULL
+   GROUP BY i."IDCliente", c."DescCliente", i."FechaIncidencia";
 CREATE VIEW "vCIIncidenciaInternaInfArt" AS
-  SELECT v.*, i."IDArticulo", a."DescArticulo"
-    FROM "vCIIncidenciaInternaInfo" v JOIN "tbIncidenciaInterna" i ON i."IDIncidencia" = v."IDIncidencia"
-    LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo";
+  SELECT i."IDIncidencia", i."FechaIncidencia", i."IDCliente", c."DescCliente", 1 AS "NIncidencias",
+         i."QRecepcionada", i."QRechazada", i."IDArticulo", a."DescArticulo"
+    FROM "tbIncidenciaInterna" i LEFT JOIN "tbMaestroCliente" c ON c."IDCliente" = i."IDCliente"
+    LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = i."IDArticulo"
+   WHERE i."IDCliente" IS NOT NULL;
 CREATE VIEW "vCIIncidenciaInternaInfArtCausas" AS
   SELECT v.*, i."IDCausaRechazo", r."DescCausaRechazo"
     FROM "vCIIncidenciaInternaInfArt" v JOIN "tbIncidenciaInterna" i ON i."IDIncidencia" = v."IDIncidencia"
