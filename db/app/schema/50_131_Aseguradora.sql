@@ -68,17 +68,19 @@ CREATE VIEW "CIHistoricoRiesgoCliente" AS
       LEFT JOIN "tbMaestroTipoModificacionRiesgo" t ON t."IDTipoModificacion" = h."IDTipoModificacion"
       LEFT JOIN "tbMaestroMotivoNoAsegurado" m ON m."IDMotivo" = h."IDMotivoNoAsegurado";
 
--- The collections of the customers covered by an insurer (CIRiesgoAseg).
+-- The collections of the customers covered by an insurer (CIRiesgoAseg), with the abbreviation of
+-- their currency.
 CREATE VIEW "vctlCICobroContRiesgoClienteEntidadAseguradora" AS
     SELECT co."IDCobro", co."IDCliente", c."DescCliente", c."IDAseguradora", a."DescAseguradora",
            c."LimiteCapitalAsegurado", co."NFactura", f."FechaFactura", co."FechaVencimiento",
            co."ImpVencimiento" AS "ImpRiesgo", co."ImpVencimientoA" AS "ImpRiesgoA", co."Situacion",
-           e."DescEstado" AS "DescSituacion"
+           e."DescEstado" AS "DescSituacion", m."Abreviatura"
       FROM "tbCobro" co
       JOIN "tbMaestroCliente" c ON c."IDCliente" = co."IDCliente"
       JOIN "tbMaestroAseguradora" a ON a."IDAseguradora" = c."IDAseguradora"
       LEFT JOIN "tbFacturaVentaCabecera" f ON f."IDFactura" = co."IDFactura"
-      LEFT JOIN "tbMaestroEstadoCobro" e ON e."IDEstado" = co."Situacion";
+      LEFT JOIN "tbMaestroEstadoCobro" e ON e."IDEstado" = co."Situacion"
+      LEFT JOIN "tbMaestroMoneda" m ON m."IDMoneda" = co."IDMoneda";
 
 -- The insured customers with what they have pending to collect (not collected yet), and those whose
 -- pending collections exceed the capital insured (frmSuperar).
