@@ -112,8 +112,26 @@ CREATE VIEW "VFrmEstadisticaACDetalladaB" AS
       JOIN "tbAlbaranCompraCabecera" c ON c."IDAlbaran" = l."IDAlbaran"
       LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
-CREATE VIEW "VFrmEstadisticaACDetalladaLoteA" AS SELECT * FROM "VFrmEstadisticaACDetalladaA";
-CREATE VIEW "VFrmEstadisticaACDetalladaLoteB" AS SELECT * FROM "VFrmEstadisticaACDetalladaB";
+-- The same lines, one row per lot they came in (tbAlbaranCompraLote: its location and quantity, the
+-- line's amount shared by the lots' quantities), with the line's discounts.
+CREATE VIEW "VFrmEstadisticaACDetalladaLoteA" AS
+    SELECT d."IDLineaAlbaran", d."IDAlbaran", d."NAlbaran", d."FechaAlbaran", d."IDProveedor", d."DescProveedor", d."EmpresaGrupo",
+           d."IDArticulo", d."DescArticulo", d."IDTipo", d."IDFamilia", d."QServida", d."Precio", l."Dto1", l."Dto2", l."Dto3",
+           CASE WHEN lt."IDLineaLote" IS NULL OR coalesce(d."QServida", 0) = 0 THEN d."Importe" ELSE d."Importe" * lt."Cantidad" / d."QServida" END AS "Importe",
+           d."IDPedido", d."IDObra", coalesce(lt."Lote", d."Lote") AS "Lote", lt."Ubicacion" AS "LoteUbicacion",
+           coalesce(lt."Cantidad", d."QServida") AS "QLote"
+      FROM "VFrmEstadisticaACDetalladaA" d
+      JOIN "tbAlbaranCompraLinea" l ON l."IDLineaAlbaran" = d."IDLineaAlbaran"
+      LEFT JOIN "tbAlbaranCompraLote" lt ON lt."IDLineaAlbaran" = d."IDLineaAlbaran";
+CREATE VIEW "VFrmEstadisticaACDetalladaLoteB" AS
+    SELECT d."IDLineaAlbaran", d."IDAlbaran", d."NAlbaran", d."FechaAlbaran", d."IDProveedor", d."DescProveedor", d."EmpresaGrupo",
+           d."IDArticulo", d."DescArticulo", d."IDTipo", d."IDFamilia", d."QServida", d."Precio", l."Dto1", l."Dto2", l."Dto3",
+           CASE WHEN lt."IDLineaLote" IS NULL OR coalesce(d."QServida", 0) = 0 THEN d."Importe" ELSE d."Importe" * lt."Cantidad" / d."QServida" END AS "Importe",
+           d."IDPedido", d."IDObra", coalesce(lt."Lote", d."Lote") AS "Lote", lt."Ubicacion" AS "LoteUbicacion",
+           coalesce(lt."Cantidad", d."QServida") AS "QLote"
+      FROM "VFrmEstadisticaACDetalladaB" d
+      JOIN "tbAlbaranCompraLinea" l ON l."IDLineaAlbaran" = d."IDLineaAlbaran"
+      LEFT JOIN "tbAlbaranCompraLote" lt ON lt."IDLineaAlbaran" = d."IDLineaAlbaran";
 
 -- What was invoiced of each article, line by line, in its month (SEnero .. SDiciembre, STotal: the
 -- quantities; SImporteA, SImporteB: the amounts), with the fields it is filtered and grouped by.
