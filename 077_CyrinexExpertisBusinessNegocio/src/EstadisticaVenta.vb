@@ -45,6 +45,13 @@ Public NotInheritable Class EstadisticaVenta
             Next
             campos.AppendFormat(", SUM(CASE WHEN YEAR({0}) = {1} THEN {2} ELSE 0 END) AS STotalLinea{3}", fecha, año, CampoATotalizar, sufijo)
         Next
+        If Años.Length = 1 Then
+            ' Without a second year its columns (suffix 2) come empty.
+            For Each mes As String In Meses
+                campos.AppendFormat(", CAST(NULL AS float) AS S{0}2", mes)
+            Next
+            campos.Append(", CAST(NULL AS float) AS STotalLinea2")
+        End If
         Dim desde As Integer = Años.Min(), hasta As Integer = Años.Max()
         filtro.Add(New DateFilterItem(fecha, FilterOperator.GreaterThanOrEqual, New Date(desde, 1, 1)))
         filtro.Add(New DateFilterItem(fecha, FilterOperator.LessThan, New Date(hasta + 1, 1, 1)))
