@@ -790,6 +790,7 @@ ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "IDPais" varchar(25);
 ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "Poblacion" varchar(300);
 ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "Provincia" varchar(300);
 ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "Telefono" varchar(300);
+ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "Texto" text;
 ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "FechaCreacionAudi" timestamp;
 ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "FechaModificacionAudi" timestamp;
 ALTER TABLE "tbObraOperario" ADD COLUMN IF NOT EXISTS "UsuarioAudi" varchar(300);
@@ -1258,6 +1259,7 @@ CREATE TABLE IF NOT EXISTS "tbObraProveedor" ("IDObraProveedor" integer NOT NULL
 ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "IDObra" integer;
 ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "IDProveedor" varchar(25);
 ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "Impuestos" integer;
+ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "TipoRetencion" integer;
 ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "FechaRetencion" timestamp;
 ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "Periodo" integer;
 ALTER TABLE "tbObraProveedor" ADD COLUMN IF NOT EXISTS "TipoPeriodo" integer;

@@ -67,11 +67,13 @@ CREATE OR REPLACE VIEW "vFrmObraMedicion" AS
     FROM "tbObraMedicion" l
     LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
 
--- the materials used
+-- the materials used, with the purchase note and invoice they came on
 CREATE OR REPLACE VIEW "vFrmObraMaterialControl" AS
-  SELECT l.*, tr."QPrev" AS "QPrevTrabajo"
+  SELECT l.*, tr."QPrev" AS "QPrevTrabajo", al."IDAlbaran",
+         (SELECT max(fl."IDFactura") FROM "tbFacturaCompraLinea" fl WHERE fl."IDLineaAlbaran" = l."IDLineaAlbaran") AS "IDFactura"
     FROM "tbObraMaterialControl" l
-    LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
+    LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo"
+    LEFT JOIN "tbAlbaranCompraLinea" al ON al."IDLineaAlbaran" = l."IDLineaAlbaran";
 
 -- the labour booked
 CREATE OR REPLACE VIEW "vFrmObraMODControl" AS
@@ -85,17 +87,21 @@ CREATE OR REPLACE VIEW "vFrmObraCentroControl" AS
     FROM "tbObraCentroControl" l
     LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
 
--- the expenses incurred
+-- the expenses incurred, with the purchase note and invoice they came on
 CREATE OR REPLACE VIEW "vFrmObraGastoControl" AS
-  SELECT l.*, tr."QPrev" AS "QPrevTrabajo"
+  SELECT l.*, tr."QPrev" AS "QPrevTrabajo", al."IDAlbaran",
+         (SELECT max(fl."IDFactura") FROM "tbFacturaCompraLinea" fl WHERE fl."IDLineaAlbaran" = l."IDLineaAlbaran") AS "IDFactura"
     FROM "tbObraGastoControl" l
-    LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
+    LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo"
+    LEFT JOIN "tbAlbaranCompraLinea" al ON al."IDLineaAlbaran" = l."IDLineaAlbaran";
 
--- the sundries incurred
+-- the sundries incurred, with the purchase note and invoice they came on
 CREATE OR REPLACE VIEW "vFrmObraVariosControl" AS
-  SELECT l.*, tr."QPrev" AS "QPrevTrabajo"
+  SELECT l.*, tr."QPrev" AS "QPrevTrabajo", al."IDAlbaran",
+         (SELECT max(fl."IDFactura") FROM "tbFacturaCompraLinea" fl WHERE fl."IDLineaAlbaran" = l."IDLineaAlbaran") AS "IDFactura"
     FROM "tbObraVariosControl" l
-    LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
+    LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo"
+    LEFT JOIN "tbAlbaranCompraLinea" al ON al."IDLineaAlbaran" = l."IDLineaAlbaran";
 
 -- the workers of the works
 CREATE OR REPLACE VIEW "vFrmObrasTrabajoOperario" AS
@@ -109,9 +115,12 @@ CREATE OR REPLACE VIEW "vFrmObraTrabajoAvance" AS
     FROM "tbObraTrabajoAvance" l
     LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
 
--- the works' billing milestones
+-- the works' billing milestones, their VAT and total also in the customer's currency
+-- (ImpIvaA, ImpTotalA by ImpVencimiento to ImpVencimientoA)
 CREATE OR REPLACE VIEW "vFrmObraTrabajoFacturacion" AS
-  SELECT l.*, tr."CodTrabajo", tr."QPrev" AS "QPrevTrabajo"
+  SELECT l.*, tr."CodTrabajo", tr."QPrev" AS "QPrevTrabajo",
+         coalesce(l."ImpIvaA" * l."ImpVencimiento" / nullif(l."ImpVencimientoA", 0), 0) AS "ImpIva",
+         coalesce(l."ImpTotalA" * l."ImpVencimiento" / nullif(l."ImpVencimientoA", 0), 0) AS "ImpTotal"
     FROM "tbObraTrabajoFacturacion" l
     LEFT JOIN "tbObraTrabajo" tr ON tr."IDTrabajo" = l."IDTrabajo";
 
