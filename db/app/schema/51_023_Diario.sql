@@ -40,7 +40,9 @@ CREATE OR REPLACE VIEW "vCtlCIDiarioCont" AS
       LEFT JOIN "tbPlanContable" p ON p."IDEjercicio" = d."IDEjercicio" AND p."IDCContable" = d."IDCContable"
       LEFT JOIN "tbMaestroEjercicio" e ON e."IDEjercicio" = d."IDEjercicio"
       LEFT JOIN "tbMaestroTipoApunte" t ON t."IDTipoApunte" = d."IDTipoApunte";
-CREATE OR REPLACE VIEW "vCTLCIDiarioContExportacion" AS SELECT * FROM "vCtlCIDiarioCont";
+-- The journal's export (CIDI_EXP) shows the entry type under AbreviaturaIDTipoApunte: the types
+-- hold no abbreviation, so it is the type's description.
+CREATE OR REPLACE VIEW "vCTLCIDiarioContExportacion" AS SELECT v.*, v."DescTipoApunte" AS "AbreviaturaIDTipoApunte" FROM "vCtlCIDiarioCont" v;
 CREATE OR REPLACE VIEW "vNegExtracto" AS SELECT * FROM "vCtlCIDiarioCont";
 CREATE OR REPLACE VIEW "vCtlCINotasAsientos" AS SELECT * FROM "vCtlCIDiarioCont";
 -- The analytic journal: one row per line and cost centre.
