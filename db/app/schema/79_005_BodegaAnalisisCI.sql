@@ -53,13 +53,31 @@ FROM "vBdgCIAnalisiVinoDetallada" w
 JOIN "tbBdgVinoVariable" vv ON vv."IDVinoAnalisis" = w."IDVinoAnalisis"
 LEFT JOIN "tbBdgVariable" v ON v."IDVariable" = vv."IDVariable";
 
--- A wine's analysis as one row, with the values of the variables its screen's filter bounds (420, AM, IPT, G).
+-- A wine's analysis as one row, with the values of the variables its screen's filter bounds (420, AM, IPT, G)
+-- and of those its layout shows.
 CREATE OR REPLACE VIEW "frmBdgCIAnalisisVinoVble" AS
 SELECT w.*,
        (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = '420') AS "420",
        (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'AM') AS "AM",
        (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'IPT') AS "IPT",
-       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'G') AS "G"
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'G') AS "G",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = '520') AS "520",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = '620') AS "620",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'AL') AS "AL",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'ANT') AS "ANT",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'ATM') AS "ATM",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'AZ') AS "AZ",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'DE') AS "DE",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'EST') AS "EST",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'GM') AS "GM",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'IC') AS "IC",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'ION') AS "ION",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'IP') AS "IP",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'PHM') AS "PHM",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'SL') AS "SL",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'ST') AS "ST",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'TAN') AS "TAN",
+       (SELECT vv."ValorNumerico" FROM "tbBdgVinoVariable" vv WHERE vv."IDVinoAnalisis" = w."IDVinoAnalisis" AND vv."IDVariable" = 'TC') AS "TC"
 FROM "vBdgCIAnalisiVinoDetallada" w;
 
 -- A vineyard's analysis (tbBdgFincaAnalisis) with its vineyard's owner, farm, variety, town, zone and holding.
