@@ -376,10 +376,16 @@ CREATE VIEW "vCIClientesRiesgoBloqueoCltes" AS
                 THEN COALESCE(c."RiesgoConcedido", 0) - (COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0))
                 ELSE 0 END AS "PorAplicar",
            CASE WHEN COALESCE(c."Riesgo", false) AND COALESCE(r."PdtePedidos", 0) + COALESCE(r."PdteAlbaranes", 0) + COALESCE(r."PdteFacturas", 0) > COALESCE(c."RiesgoConcedido", 0)
-                THEN 1 ELSE 0 END AS "Excedido"
+                THEN 1 ELSE 0 END AS "Excedido",
+           -- the rented material pending to invoice of the last risk analysis, and the live risk
+           -- (its collections not collected yet).
+           NULLIF(a."PdteFacturarMatAlquilado", '')::double precision AS "PdteFacturarMatAlquilado",
+           COALESCE((SELECT SUM(co."ImpVencimientoA") FROM "tbCobro" co
+                      WHERE co."IDCliente" = c."IDCliente" AND co."FechaCobro" IS NULL), 0) AS "RiesgoVivo"
       FROM "tbMaestroCliente" c
       LEFT JOIN "vNegClienteRiesgo" r ON r."IDCliente" = c."IDCliente"
-      LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = c."IDOperarioBloqueo";
+      LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = c."IDOperarioBloqueo"
+      LEFT JOIN "tbClienteAnalisisRiesgo" a ON a."IDCliente" = c."IDCliente";
 
 -- The commercial query of a customer: its offers' lines and what they were ordered as, and its offers.
 CREATE VIEW "VfrmClientesConsultaComerciales" AS
