@@ -257,13 +257,13 @@ CREATE VIEW "vCIActualizarPlazo" AS
 
 CREATE VIEW "vFrmCIActualizarPuntoPedido" AS
     SELECT aa."IDArticulo" || '|' || aa."IDAlmacen" AS "ID", aa."IDArticulo", a."DescArticulo", aa."IDAlmacen",
-           a."IDTipo", a."IDFamilia", a."IDSubfamilia", aa."PuntoPedido", aa."StockFisico"
+           a."IDTipo", a."IDFamilia", a."IDSubfamilia", aa."PuntoPedido", aa."StockFisico", a."Compra", a."Fabrica"
       FROM "tbArticuloAlmacen" aa
       JOIN "tbMaestroArticulo" a ON a."IDArticulo" = aa."IDArticulo";
 
 CREATE VIEW "vFrmCIActualizarLoteMnimo" AS
     SELECT aa."IDArticulo" || '|' || aa."IDAlmacen" AS "ID", aa."IDArticulo", a."DescArticulo", aa."IDAlmacen",
-           a."IDTipo", a."IDFamilia", a."IDSubfamilia", aa."LoteMinimo", aa."StockFisico"
+           a."IDTipo", a."IDFamilia", a."IDSubfamilia", aa."LoteMinimo", aa."StockFisico", a."Compra", a."Fabrica"
       FROM "tbArticuloAlmacen" aa
       JOIN "tbMaestroArticulo" a ON a."IDArticulo" = aa."IDArticulo";
 
