@@ -115,6 +115,7 @@ CREATE TABLE IF NOT EXISTS "tbArticuloRutaAMFE" (
 CREATE TABLE IF NOT EXISTS "tbMaestroAuditor" (
     "IDAuditor" varchar(25) NOT NULL,
     "DescAuditor" varchar(300),
+    "Interno" boolean DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -218,6 +219,7 @@ CREATE TABLE IF NOT EXISTS "tbMaestroCalificacion" (
     "DescCalificacion" varchar(300),
     "IndiceHasta" double precision DEFAULT 0,
     "Homologable" boolean DEFAULT false,
+    "FrecuenciaControl" integer DEFAULT 0,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -304,6 +306,7 @@ CREATE TABLE IF NOT EXISTS "tbMaestroDemerito" (
 CREATE TABLE IF NOT EXISTS "tbMaestroEstadoHomologacion" (
     "IDEstadoHomologacion" varchar(25) NOT NULL,
     "DescEstadoHomologacion" varchar(300),
+    "Expedible" boolean DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),

@@ -186,7 +186,7 @@ CREATE VIEW "vFrmProveedorValoracion" AS
   SELECT p."IDProveedor", p."DescProveedor", v."IDValoracion", v."IDCalificacion", k."DescCalificacion", k."Homologable",
          v."FechaDesdeCalificada", v."FechaHastaCalificada", v."FechaUltimaCalificacion", v."ResultadoActual",
          v."IDCalificacionCC", v."ResultadoActualCC", v."IDCalificacionFinal", v."IDCalificacionFinalCC",
-         v."FechaDesde", v."FechaHasta"
+         v."IDCalificacionNueva", v."IDCalificacionNuevaCC", v."FechaDesde", v."FechaHasta"
     FROM "tbMaestroProveedor" p
     LEFT JOIN (SELECT DISTINCT ON ("IDProveedor") * FROM "tbProveedorValoracion"
                 ORDER BY "IDProveedor", "FechaUltimaCalificacion" DESC NULLS LAST, "IDValoracion" DESC) v
