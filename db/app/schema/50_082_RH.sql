@@ -72,6 +72,7 @@ CREATE TABLE "tbRHSituacion" (
     "DescSituacion" varchar(300),
     "Estado" integer NOT NULL DEFAULT 1,
     "Predeterminado" boolean NOT NULL DEFAULT false,
+    "Candidato" boolean NOT NULL DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -108,6 +109,8 @@ CREATE TABLE "tbRHEstadoContrato" (
 CREATE TABLE "tbRHContratoSS" (
     "IDContratoSS" varchar(25) NOT NULL,
     "DescContratoSS" varchar(300),
+    "RealDecreto" varchar(300),
+    "Temporal" boolean NOT NULL DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -380,6 +383,7 @@ CREATE TABLE "tbRHOperarioReconocimiento" (
 CREATE TABLE "tbRHVacuna" (
     "IDVacuna" varchar(25) NOT NULL,
     "DescVacuna" varchar(300),
+    "Recuerdo" boolean NOT NULL DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -552,6 +556,16 @@ CREATE TABLE "tbRHOperarioPersonaContacto" (
 -- Groups whose users see the employee file's tabs (RHRolSolapaOperario).
 CREATE TABLE "tbRHRolSolapaOperario" (
     "IDGrupo" uuid NOT NULL,
+    "TabPageCabecera" boolean NOT NULL DEFAULT false,
+    "TabPageDiscapacidad" boolean NOT NULL DEFAULT false,
+    "TabPagePersonaContacto" boolean NOT NULL DEFAULT false,
+    "TabPagePerfil" boolean NOT NULL DEFAULT false,
+    "TabPageFormacion" boolean NOT NULL DEFAULT false,
+    "TabPageContratos" boolean NOT NULL DEFAULT false,
+    "TabPageAbsentismo" boolean NOT NULL DEFAULT false,
+    "TabPageReconocimientos" boolean NOT NULL DEFAULT false,
+    "TabPageSeguimiento" boolean NOT NULL DEFAULT false,
+    "TabPageSatisfaccion" boolean NOT NULL DEFAULT false,
     "FechaCreacionAudi" timestamp,
     "FechaModificacionAudi" timestamp,
     "UsuarioAudi" varchar(50),
@@ -1225,8 +1239,9 @@ CREATE OR REPLACE VIEW "vNegRHPlantillaDetalle" AS
 -- The trades of the sections for the map of risks (RHSeccionOficio.GetMapaDeRiesgo) ...
 CREATE OR REPLACE VIEW "vCIRHMapaRiesgos" AS
     SELECT so."IDEmpresa", e."DescEmpresa", so."IDSeccion", s."DescSeccion", so."IDOficio", f."DescOficio", so."Evaluado",
-           so."IDEvalRevUltima"
+           so."IDEvalRevUltima", r."FechaRevision", r."NumRev"
       FROM "tbRHSeccionOficio" so
+      LEFT JOIN "tbRHEvaluacionOficioRevision" r ON r."IDEvaluacionRev" = so."IDEvalRevUltima"
       LEFT JOIN "tbRHEmpresa" e ON e."IDEmpresa" = so."IDEmpresa"
       LEFT JOIN "tbRHSeccion" s ON s."IDEmpresa" = so."IDEmpresa" AND s."IDSeccion" = so."IDSeccion"
       LEFT JOIN "tbMaestroOficio" f ON f."IDOficio" = so."IDOficio";

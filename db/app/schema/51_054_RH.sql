@@ -755,8 +755,9 @@ CREATE OR REPLACE VIEW "vMntoRHOperarioExperiencia" AS
       FROM "tbRHOperarioExperiencia" t;
 
 CREATE OR REPLACE VIEW "vMntoRHOperarioFormacion" AS
-    SELECT t.*
-      FROM "tbRHAccionFormacionParticipante" t;
+    SELECT t.*, a."CodAccion"
+      FROM "tbRHAccionFormacionParticipante" t
+      LEFT JOIN "tbRHAccionFormacion" a ON a."IDAccion" = t."IDAccion";
 
 CREATE OR REPLACE VIEW "vMntoRHOperarioPersonaContacto" AS
     SELECT t.*
@@ -940,7 +941,11 @@ CREATE OR REPLACE VIEW "vCIVacunacionesPendientes" AS
       LEFT JOIN "vCIRHContratosBase" b ON b."IDOperario" = ov."IDOperario" AND b."Activo";
 
 CREATE OR REPLACE VIEW "vCIRHAccionesFormativas" AS
-    SELECT a.* FROM "tbRHAccionFormacion" a;
+    SELECT a.*, g."DescGrupoFormacion", m."DescModalidad", n."DescNivel"
+      FROM "tbRHAccionFormacion" a
+      LEFT JOIN "tbRHGrupoFormacion" g ON g."IdGrupoFormacion" = a."IdGrupoFormacion"
+      LEFT JOIN "tbRHModalidadFormacion" m ON m."IDModalidad" = a."IDModalidad"
+      LEFT JOIN "tbRHNivelFormacion" n ON n."IDNivel" = a."IDNivel";
 
 CREATE OR REPLACE VIEW "vCIRHResumenAccionesFormativas" AS
     SELECT a."IdGrupoFormacion", a."Año",
