@@ -4,9 +4,10 @@
 ALTER TABLE "tbRHEncuestaRespuestas" ADD COLUMN IF NOT EXISTS "Texto" text;
 
 CREATE OR REPLACE VIEW "frmMntoEncuestaSatisfaccion" AS
-    SELECT e."IDEncuesta", e."IDTipoEncuesta", e."Fecha", e."Objetivo", e."Estado", e."Anonima",
+    SELECT e."IDEncuesta", e."IDTipoEncuesta", t."DescTipoEncuesta", e."Tipo", e."Fecha", e."Objetivo", e."Estado", e."Anonima",
            e."IDCliente", e."IDProveedor", e."IDEmpresa"
-      FROM "tbRHEncuesta" e;
+      FROM "tbRHEncuesta" e
+      LEFT JOIN "tbRHTipoEncuesta" t ON t."IDTipoEncuesta" = e."IDTipoEncuesta";
 
 CREATE OR REPLACE VIEW "frmMntoEncuestaSatisfaccionDimensiones" AS
     SELECT e."IDEncuesta", e."IDTipoEncuesta", d."IDDimension", d."DescDimension",
