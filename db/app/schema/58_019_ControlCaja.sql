@@ -107,16 +107,21 @@ CREATE VIEW "vCIConsultaTarifa" AS
 CREATE VIEW "vMntoSolicitudTransferenciaCabecera" AS
     SELECT s.* FROM "tbSolicitudTransferenciaCabecera" s;
 CREATE VIEW "vMntoSolicitudTransferenciaLinea" AS
-    SELECT l.*, a."DescArticulo"
+    SELECT l.*, a."DescArticulo", s."IDCentroGestionSolicitante" AS "IDCentroGestionOrigen",
+           (SELECT max(t."IdAlbaranTransferencia") FROM "tbAlbaranTransferenciaLinea" t
+             WHERE t."IdSolicitudLinea" = l."IdSolicitudLinea") AS "IdAlbaranTransferencia"
       FROM "tbSolicitudTransferenciaLinea" l
+      LEFT JOIN "tbSolicitudTransferenciaCabecera" s ON s."IDSolicitud" = l."IDSolicitud"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
 CREATE VIEW "vAlbaranTransferenciaCabecera" AS
     SELECT t.* FROM "tbAlbaranTransferenciaCabecera" t;
 CREATE VIEW "vAlbaranTransferenciaLinea" AS
-    SELECT l.*, t."NAlbaranTransferencia", t."IDSolicitud", s."NSolicitud", s."FechaSolicitud"
+    SELECT l.*, t."NAlbaranTransferencia", t."IDSolicitud", s."NSolicitud", s."FechaSolicitud",
+           a."GestionStockPorLotes", a."NSerieObligatorio"
       FROM "tbAlbaranTransferenciaLinea" l
       JOIN "tbAlbaranTransferenciaCabecera" t ON t."IDAlbaranTransferencia" = l."IdAlbaranTransferencia"
-      LEFT JOIN "tbSolicitudTransferenciaCabecera" s ON s."IDSolicitud" = t."IDSolicitud";
+      LEFT JOIN "tbSolicitudTransferenciaCabecera" s ON s."IDSolicitud" = t."IDSolicitud"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
 -- The cash count's sales by payment: each payment of a till's ticket, dated by its ticket, marked
 -- when its method is the centre's cash one (Efectivo) or a card (Tarjeta).
 CREATE VIEW "vFrmMntoTPVImportes" AS
@@ -148,7 +153,7 @@ CREATE VIEW "VfrmGenerarTransferencia" AS
            s."IDCentroGestionSolicitado" AS "IDCentroGestionOrigen", s."IDAlmacenOrigen",
            s."IDCentroGestionSolicitante" AS "IDCentroGestionDestino", s."IDAlmacenDestino", s."IDOperario"
       FROM "tbSolicitudTransferenciaLinea" l
-      JOIN "tbSolicitudTransferenciaCabecera" s ON s."IDSolicitud" = l."IDSolicitud"
+      LEFT JOIN "tbSolicitudTransferenciaCabecera" s ON s."IDSolicitud" = l."IDSolicitud"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
 -- The counters the transfer notes number from.
 CREATE VIEW "VContadorTransferencia" AS
