@@ -60,7 +60,9 @@ CREATE OR REPLACE VIEW "vFrmAsientoSaldoAB" AS
 -- Fiscal years, chart of accounts, closing periods and the first and last period of each year.
 CREATE OR REPLACE VIEW "frmMntoEjerCont" AS SELECT * FROM "tbMaestroEjercicio";
 -- BotonAnalitica: the button column that opens an account's analytic split.
-CREATE OR REPLACE VIEW "vCtlMntoPlanCont" AS SELECT p.*, CAST(NULL AS varchar(1)) AS "BotonAnalitica" FROM "tbPlanContable" p;
+CREATE OR REPLACE VIEW "vCtlMntoPlanCont" AS SELECT p.*, CAST(NULL AS varchar(1)) AS "BotonAnalitica",
+    EXISTS (SELECT 1 FROM "tbPlanContableAnalitica" a WHERE a."IDEjercicio" = p."IDEjercicio" AND a."IDCContable" = p."IDCContable") AS "ExisteDesglose"
+    FROM "tbPlanContable" p;
 CREATE OR REPLACE VIEW "advPlanContableAcum" AS SELECT "IDEjercicio", "IDCContable", "DescCContable" FROM "tbPlanContable";
 CREATE OR REPLACE VIEW "vFrmMntoCierreCierre" AS SELECT * FROM "tbMaestroCierre";
 CREATE OR REPLACE VIEW "vNegPeriodosLimiteEjercicio" AS
