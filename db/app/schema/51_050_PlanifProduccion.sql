@@ -55,7 +55,10 @@ CREATE TABLE IF NOT EXISTS "tbMRPAjustesValores" (
 -- The orders-to-create screen (CIOrdenesACrear) and the orders made from them (079 CrearOFs, one
 -- by one or grouped: the same rows, the group's key as IDNecesidad).
 CREATE VIEW "vFrmMntoPlanifFabCrearOFs" AS
-    SELECT j.*, a."DescArticulo", a."IDTipo", a."IDFamilia"
+    SELECT j.*, a."DescArticulo", a."IDTipo", a."IDFamilia",
+           (SELECT max(f."PorcentajeRechazo") FROM "tbPlanifAlmacenTrabajoFabricacion" f
+             WHERE f."IDUsuario" = j."IDUsuario" AND f."IDArticulo" = j."IDArticulo"
+               AND f."IDAlmacen" IS NOT DISTINCT FROM j."IDAlmacen") AS "PorcentajeRechazo"
       FROM "tbMRPAjustesValores" j
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = j."IDArticulo";
 CREATE VIEW "negPlanifFabCrearOfs" AS
