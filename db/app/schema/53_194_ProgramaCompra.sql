@@ -180,9 +180,10 @@ CREATE VIEW "vFrmProgramaCompraPlanEntregas" AS
 
 -- The history of the programmes' lines, with the supplier and the article's family (MntoHistProg, FrmMod).
 CREATE VIEW "vFrmHistProgCompra" AS
-    SELECT h.*, p."IDProveedor", l."IDArticulo", l."DescArticulo", a."IDFamilia"
+    SELECT h.*, p."IDProveedor", pr."DescProveedor", l."IDArticulo", l."DescArticulo", a."IDFamilia"
       FROM "tbHistProgramaCompra" h
       LEFT JOIN "tbProgramaCompraCabecera" p ON p."IDPrograma" = h."IDPrograma"
+      LEFT JOIN "tbMaestroProveedor" pr ON pr."IDProveedor" = p."IDProveedor"
       LEFT JOIN "tbProgramaCompraLinea" l ON l."IDLineaPrograma" = h."IDLineaPrograma"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo";
 
