@@ -49,9 +49,9 @@ $$;
 
 CREATE OR REPLACE FUNCTION getjobhistory(p_job varchar)
 RETURNS TABLE ("ID" uuid, "IDJob" uuid, "FechaIni" timestamp, "FechaFin" timestamp, "EndState" integer,
-               "Descripcion" varchar)
+               "Descripcion" varchar, "Duracion" timestamp)
 LANGUAGE sql STABLE AS $$
-    SELECT id, idjob, fechaini, fechafin, endstate, descripcion
+    SELECT id, idjob, fechaini, fechafin, endstate, descripcion, timestamp '1900-01-01' + (fechafin - fechaini)
       FROM xjobhistory
      WHERE p_job IS NULL OR p_job = '' OR idjob = p_job::uuid
      ORDER BY fechaini DESC
