@@ -446,7 +446,12 @@ CREATE OR REPLACE VIEW "vFrmMntoOfertaComercialArticulo" AS
 CREATE OR REPLACE VIEW "vFrmMntoOfertaComercialConcepto" AS
     SELECT l."IDLineaOfertaComercial", l."IDOfertaComercial", l."IDConcepto", l."DescConcepto", l."Orden",
            l."Acumular", l."ImpOfertaVenta", l."ImpOfertaVentaA", l."ImpCosteOferta", l."ImpCosteOfertaA",
-           l."MargenOfertaTrabajo"
+           l."MargenOfertaTrabajo",
+           -- the concept's detail lines on which actions ran (customer updated, sale or purchase
+           -- completed: OfertaEnCurso's checks), which lock the line.
+           (SELECT count(*) FROM "tbOfertaComercialDetalle" d
+             WHERE d."IDOfertaComercial" = l."IDOfertaComercial" AND d."IDConcepto" = l."IDConcepto"
+               AND (d."EstadoCliente" = 1 OR d."EstadoVenta" = 2 OR d."EstadoCompra" = 2)) AS "Acciones"
       FROM "tbOfertaComercialLinea" l;
 
 -- The offers with their customer and state (economic breakdown query).
