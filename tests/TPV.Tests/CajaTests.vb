@@ -116,4 +116,28 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         lin.Update(dt)
     End Sub
 
+    <Test()> Public Sub UnMovimientoDeCajaSeGuardaConSuImporteEnLaMonedaA()
+        ' As the till's cash movements (frmSalidaMovCajaTPV) save the rows of their grid.
+        Dim diario As New Cyrinex.Expertis.Business.Financiero.DiarioCaja
+        Dim data As DataTable = New DataEngine().Filter("vControlCajaMovimientos", New NoRowsFilterItem)
+        Dim fila As DataRow = data.NewRow()
+        fila("FechaApunte") = Today
+        fila("IDTipoMovimiento") = enumTipoMovimientoCaja.Egreso
+        fila("IDBancoPropio") = "BPTES1"
+        fila("IDCContable") = "57000000"
+        fila("DescApunte") = "Pago de la prueba de caja"
+        fila("Importe") = 12.5
+        fila("ImporteA") = 0
+        data.Rows.Add(fila)
+        Try
+            diario.Update(data)
+            Dim guardado As DataTable = diario.Filter(New StringFilterItem("DescApunte", "Pago de la prueba de caja"))
+            Assert.AreEqual(1, guardado.Rows.Count)
+            Assert.AreEqual(12.5, CDbl(guardado.Rows(0)("ImporteA")))
+        Finally
+            Dim dt As DataTable = diario.Filter(New StringFilterItem("DescApunte", "Pago de la prueba de caja"))
+            If dt.Rows.Count > 0 Then diario.Delete(dt)
+        End Try
+    End Sub
+
 End Class
