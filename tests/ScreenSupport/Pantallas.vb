@@ -26,6 +26,11 @@ Public NotInheritable Class Pantallas
         Return (From i As Integer In Enumerable.Range(0, grid.RowCount) Select CStr(grid.GetRow(i).Cells(clave).Value & String.Empty)).ToList()
     End Function
 
+    ''' <summary>The table the grid shows (its DataSource, or the table of its DataView).</summary>
+    Public Shared Function Datos(ByVal grid As Janus.Windows.GridEX.GridEX) As DataTable
+        Return If(TypeOf grid.DataSource Is DataView, DirectCast(grid.DataSource, DataView).Table, DirectCast(grid.DataSource, DataTable))
+    End Function
+
     ''' <summary>The index of the grid's row whose column holds this value.</summary>
     Public Shared Function Fila(ByVal grid As Janus.Windows.GridEX.GridEX, ByVal clave As String, ByVal valor As String) As Integer
         Dim i As Integer = Columna(grid, clave).IndexOf(valor)

@@ -43,7 +43,7 @@
                 If caso(1) IsNot Nothing Then DirectCast(caso(1), Action(Of FormBase))(form)
                 faltan.AddRange(Pantallas.Responder(Sub() form.Execute()).Select(Function(t) CStr(caso(0)) & ": " & t))
                 Dim grid As GridEX = form.Grid
-                datos(CStr(caso(0))) = If(TypeOf grid.DataSource Is DataView, DirectCast(grid.DataSource, DataView).Table, DirectCast(grid.DataSource, DataTable)).Copy()
+                datos(CStr(caso(0))) = Pantallas.Datos(grid).Copy()
                 For Each campo As String In caso.Skip(2)
                     Dim columna As GridEXColumn = grid.RootTable.Columns(campo)
                     If columna Is Nothing OrElse Not datos(CStr(caso(0))).Columns.Contains(columna.DataMember) Then faltan.Add(caso(0) & "/" & campo)

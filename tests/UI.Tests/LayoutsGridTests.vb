@@ -38,7 +38,7 @@
                     Pantallas.SinMensajes(Sub() DirectCast(form, SimpleMnto).NavigateToPrimaryKey(New Object() {caso(1)}))
                 End If
                 Dim grid As GridEX = Pantallas.Campo(Of GridEX)(form, CStr(caso(2)))
-                Dim datos As DataTable = If(TypeOf grid.DataSource Is DataView, DirectCast(grid.DataSource, DataView).Table, DirectCast(grid.DataSource, DataTable))
+                Dim datos As DataTable = Pantallas.Datos(grid)
                 If grid.RowCount = 0 Then faltan.Add(caso(0) & "/" & caso(2) & ": no rows")
                 For Each campo As String In caso.Skip(3)
                     Dim columna As GridEXColumn = grid.RootTable.Columns(campo)
