@@ -165,6 +165,8 @@ Partial Public Class MntoObraPresup
     Protected Overridable Sub UpdatedDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RecordUpdated, Me.RecordDeleted
 
         InicializeNeededData()
+        ' Deleting the only budget shown leaves no record to reload.
+        If CurrentRow Is Nothing Then Return
         RefreshPresup(-1)
 
         TabPresupuestos_Click(TabPresupuestos, New System.EventArgs)

@@ -124,4 +124,22 @@
         End Try
     End Sub
 
+    <Test()> Public Sub BorrarUnPresupuestoBorraSusTrabajosYSusLineas()
+        Dim id As Integer = NuevoPresupuesto()
+        Dim trabajo As Integer = NuevoID()
+        Fila(New ObraTrabajoPresup(), "IDTrabajoPresup", trabajo, "IDPresup", id, "CodTrabajo", "1", "DescTrabajo", "Solera", "Nivel", 0, _
+             "Secuencia", 1, "TipoLinea", 0, "QPresup", 50, "QUnidad", 50, "IDTipoObra", "GEN")
+        Fila(New ObraPresupMaterial(), "IDLineaMaterial", NuevoID(), "IDPresup", id, "IDTrabajoPresup", trabajo, "Secuencia", 10, _
+             "IDMaterial", Material, "DescMaterial", "Hormigón HA-25", "QUnidad", 1, "QPresup", 50, "PrecioPresupMatA", 80)
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = AbrirPresupuesto(id)
+        Try
+            Dim textos As List(Of String) = Expertis.ScreenSupport.Pantallas.Responder(Sub() Expertis.ScreenSupport.Pantallas.Comando(form, "Delete"), System.Windows.Forms.DialogResult.Yes)
+            Assert.AreEqual(0, New ObraPresupCabecera().SelOnPrimaryKey(id).Rows.Count, String.Join(" | ", textos))
+            Assert.AreEqual(0, Trabajos(id).Rows.Count)
+            Assert.AreEqual(0, New ObraPresupMaterial().Filter(New NumberFilterItem("IDPresup", id)).Rows.Count)
+        Finally
+            Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
