@@ -260,4 +260,46 @@
         Assert.AreEqual(0, New HistoricoMovimiento().SelOnPrimaryKey(movimiento).Rows.Count, "its movement goes")
     End Sub
 
+    <Test()> Public Sub ConGestionDeAlquilerUnaMaquinaAlquiladaLlevaLaOrdenASuObraYSuDireccion()
+        ' The seeded rental A-EJ-01 of O78CLI (078's seeds: db/app/seed/70_078_Alquiler.sql gives it its
+        ' site address), its job 1; the machine went out to it on a deposit note (its lot).
+        Dim activo As String = Datos.Activo(0)
+        Dim albaran As Integer = NuevoID()
+        Dim alb As New AlbaranVentaCabecera
+        Dim lin As New AlbaranVentaLinea
+        Dim cab As DataTable = NuevaFila(alb, New Object() {"IDAlbaran", albaran, "NAlbaran", "AV075-" & albaran, "FechaAlbaran", #6/3/2024#, _
+                                                            "IDTipoAlbaran", "A078DEP", "IDCliente", "O78CLI", "IDMoneda", Moneda, "CambioA", 1, "CambioB", 1, "Estado", 0})
+        Dim linea As DataTable = NuevaFila(lin, New Object() {"IDLineaAlbaran", NuevoID(), "IDAlbaran", albaran, "IDObra", 97800200, "IDTrabajo", 97800211, _
+                                                            "IDArticulo", "ALQ-AND", "QServida", 1, "Lote", activo})
+        cab.TableName = alb.Entity
+        linea.TableName = lin.Entity
+        Using TestSession.EnterCall()
+            BusinessHelper.UpdateTable(cab)
+            BusinessHelper.UpdateTable(linea)
+        End Using
+        Dim antes As String = New Cyrinex.Expertis.Business.General.Parametro().Texto("GESTALQ")
+        Parametro("GESTALQ", "1")
+        Try
+            Dim bo As New MntoOT
+            Dim ot As BusinessData = New BusinessData(NuevaOT(activo).Rows(0))
+            ot = bo.ApplyBusinessRule("IDActivo", activo, ot, New BusinessData)
+            Assert.AreEqual(97800200, CInt(ot("IDObra")))
+            Assert.AreEqual(97800211, CInt(ot("IDTrabajo")))
+            Assert.AreEqual("O78CLI", ot("IDCliente"))
+            Assert.AreEqual("Calle del Andamio 7", ot("Direccion"), "the project's site address")
+            Assert.AreEqual("Valladolid", ot("Poblacion"))
+
+            ' The same project typed again finds the machine there (the deposit notes of the project).
+            ot = bo.ApplyBusinessRule("IDObra", 97800200, ot, New BusinessData)
+            Assert.AreEqual(97800211, CInt(ot("IDTrabajo")))
+        Finally
+            Parametro("GESTALQ", antes)
+            ' The note gone again, so that what the rental has to bill stays what its seeds give.
+            Using TestSession.EnterCall()
+                AdminData.Execute("DELETE FROM tbAlbaranVentaLinea WHERE IDAlbaran = " & albaran, ExecuteCommand.ExecuteNonQuery)
+                AdminData.Execute("DELETE FROM tbAlbaranVentaCabecera WHERE IDAlbaran = " & albaran, ExecuteCommand.ExecuteNonQuery)
+            End Using
+        End Try
+    End Sub
+
 End Class
