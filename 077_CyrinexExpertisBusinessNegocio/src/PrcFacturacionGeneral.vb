@@ -157,10 +157,11 @@ Public Class ProcesoFacturacionVenta
 
     ''' <summary>
     ''' Saves each proposed invoice in its own transaction: its header (numbered by its counter, with
-    ''' the date, declaration date and year the user gave, and its totals), its lines, and the notes it
-    ''' invoices (their lines and the notes become invoiced). The proposal's row takes the invoice's id
-    ''' and number. An invoice whose save fails is rolled back and logged; the others go on. The log
-    ''' lists the invoices made (IDElement IDFactura, NElement NFactura).
+    ''' the date, declaration date and year the user gave, and its totals, also in currency A), its
+    ''' lines, its taxable bases (one per VAT type of its lines), and the notes it invoices (their lines
+    ''' and the notes become invoiced). The proposal's row takes the invoice's id and number. An invoice
+    ''' whose save fails is rolled back and logged; the others go on. The log lists the invoices made
+    ''' (IDElement IDFactura, NElement NFactura).
     ''' </summary>
     Public Shared Function Grabar(ByVal propuesta As ResultFacturacion, ByVal services As ServiceProvider) As ResultFacturacion
         Dim r As New ResultFacturacion
@@ -202,9 +203,13 @@ Public Class ProcesoFacturacionVenta
             drCab(campo) = drFra(campo)
         Next
         drCab("BaseImponibleA") = Nz(drFra("BaseImponible"), 0) * Nz(drFra("CambioA"), 1)
+        drCab("ImpIvaA") = Nz(drFra("ImpIva"), 0) * Nz(drFra("CambioA"), 1)
+        drCab("ImpTotalA") = Nz(drFra("ImpTotal"), 0) * Nz(drFra("CambioA"), 1)
         drCab("Estado") = 0
         dtCab.Rows.Add(drCab)
 
+        Dim dtBases As DataTable = New FacturaVentaBaseImponible().AddNew()
+        Dim bases As New Dictionary(Of String, DataRow)(StringComparer.OrdinalIgnoreCase)
         Dim dtLin As DataTable = New FacturaVentaLinea().AddNew()
         Dim oAlbLin As New AlbaranVentaLinea
         Dim dtAlbLin As DataTable = Nothing
@@ -217,6 +222,23 @@ Public Class ProcesoFacturacionVenta
                 drLin(campo) = drP(campo)
             Next
             dtLin.Rows.Add(drLin)
+
+            If Length(drP("IDTipoIva")) > 0 Then
+                Dim drBase As DataRow = Nothing
+                If Not bases.TryGetValue(CStr(drP("IDTipoIva")), drBase) Then
+                    drBase = dtBases.NewRow
+                    drBase("IDFactura") = drCab("IDFactura")
+                    drBase("IDTipoIva") = drP("IDTipoIva")
+                    drBase("Factor") = FacturaVentaCabecera.FactorIva(drP("IDTipoIva"))
+                    drBase("BaseImponible") = 0 : drBase("BaseImponibleA") = 0 : drBase("ImpIva") = 0 : drBase("ImpIvaA") = 0
+                    dtBases.Rows.Add(drBase)
+                    bases(CStr(drP("IDTipoIva"))) = drBase
+                End If
+                drBase("BaseImponible") += Nz(drP("Importe"), 0)
+                drBase("BaseImponibleA") += Nz(drP("ImporteA"), 0)
+                drBase("ImpIva") += Nz(drP("ImpIva"), 0)
+                drBase("ImpIvaA") += Nz(drP("ImpIva"), 0) * Nz(drFra("CambioA"), 1)
+            End If
 
             Dim dtA As DataTable = oAlbLin.SelOnPrimaryKey(drP("IDLineaAlbaran"))
             Dim drA As DataRow = dtA.Rows(0)
@@ -231,6 +253,7 @@ Public Class ProcesoFacturacionVenta
 
         BusinessHelper.UpdateTable(GetType(FacturaVentaCabecera).Name, dtCab)
         BusinessHelper.UpdateTable(GetType(FacturaVentaLinea).Name, dtLin)
+        BusinessHelper.UpdateTable(GetType(FacturaVentaBaseImponible).Name, dtBases)
         If Not dtAlbLin Is Nothing Then BusinessHelper.UpdateTable(GetType(AlbaranVentaLinea).Name, dtAlbLin)
         For Each IDAlbaran As Object In albaranes
             Dim f As New Filter

@@ -6,15 +6,15 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     ''' payments 3 (the bank reconciliation screen filters them by number), closing entries 8 and
     ''' re-opening entries 10 (the journal's delete rule and the opening proposal read them by
     ''' number), purchase invoices 13, and 47 to 49 the closing and settlement types that the
-    ''' journal never lets a user delete.
+    ''' journal never lets a user delete. The sales invoice posting names its type Normal.
     ''' </summary>
     Public Enum enumDiarioTipoApunte
         Manual = 0
-        Normal = 0
         Apunte = 0
         enDATManual = 0
         tbAsiento = 0
         FacturaVenta = 1
+        Normal = 1
         Venta = 1
         enumDiarioTipoApunteFacturaVenta = 1
         Cobro = 2

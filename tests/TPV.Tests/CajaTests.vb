@@ -99,7 +99,7 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
     End Sub
 
     ''' <summary>A line of the sale: quantity and price without VAT, the VAT type of its item.</summary>
-    Private Shared Sub Linea(ByVal IDAlbaran As Integer, ByVal IDArticulo As String, ByVal Cantidad As Double, ByVal Precio As Double)
+    Friend Shared Sub Linea(ByVal IDAlbaran As Integer, ByVal IDArticulo As String, ByVal Cantidad As Double, ByVal Precio As Double)
         Dim art As DataRow = New Articulo().SelOnPrimaryKey(IDArticulo).Rows(0)
         Dim lin As New AlbaranVentaLinea
         Dim dt As DataTable = lin.AddNew()

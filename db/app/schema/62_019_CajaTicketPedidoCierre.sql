@@ -1,10 +1,11 @@
 -- 019 ControlCaja, issue 25's last jobs. The till's sale reads whether its customer pays the
 -- equivalence surcharge (MntoTPV.DesglosarImporte: TieneRE of the header), so its view is made
--- again with it.
+-- again with it; the sales control's "Factura" (ControlVentas.CrearFactura) invoices only the sales
+-- of a customer of the general invoicing (its TipoFacturacion).
 DROP VIEW IF EXISTS "vFrmTPVVenta";
 CREATE VIEW "vFrmTPVVenta" AS
     SELECT c.*, cl."DescCliente", o."DescOperario" AS "DescVendedorTPV", d."RazonSocial", v."DescOperario" AS "DescVendedor",
-           coalesce(cl."TieneRE", false) AS "TieneRE"
+           coalesce(cl."TieneRE", false) AS "TieneRE", cl."TipoFacturacion"
       FROM "tbAlbaranVentaCabecera" c
       LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
       LEFT JOIN "tbMaestroOperario" o ON o."IDOperario" = c."IDVendedorTPV"

@@ -1,0 +1,40 @@
+-- 073 Financiero: the posting templates of the sales invoices (FacturaVenta), the VAT close
+-- (CierreIVA) and the compensation of collections and payments (Compensacion), each marked
+-- Seleccion with an account of the current exercise's chart, which these rows add. A template's
+-- account is the one a line takes when its view gives none (the customer's, the article's, the VAT
+-- type's...).
+
+-- The sales invoice (PrcCrearAsientoFV): the customer owes the total; sales, VAT, surcharges and
+-- other taxes are credited; the customer's withholding and the mortgage taken over are debited.
+-- Under the permanent inventory the cost of the goods sold leaves the pending customer or the
+-- stock for the cost of sales.
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+SELECT to_char(now(), 'YYYY'), c, d, true
+  FROM (VALUES ('430000000', 'Clientes'), ('430900000', 'Clientes, retenciones de garantía'),
+               ('432000000', 'Clientes, albaranes pendientes de facturar'), ('438000000', 'Anticipos de clientes'),
+               ('700000000', 'Ventas de mercaderías'), ('610000000', 'Variación de existencias de mercaderías'),
+               ('300000000', 'Mercaderías'), ('477000000', 'H.P. IVA repercutido'),
+               ('477100000', 'H.P. IVA repercutido, recargo de equivalencia'), ('477900000', 'Otros impuestos repercutidos'),
+               ('473000000', 'H.P. retenciones y pagos a cuenta'), ('762000000', 'Ingresos de créditos'),
+               ('170000000', 'Deudas a largo plazo con entidades de crédito'), ('572000000', 'Bancos')) v(c, d)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('FV073', 'FacturaVenta', 'CuentaCliente', '430000000', 'D', ' {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaVenta', '700000000', 'H', ' {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaIVA', '477000000', 'H', ' IVA {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaRecEqui', '477100000', 'H', ' R.E. {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaImpuestos', '477900000', 'H', ' Impuestos {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaRecFin', '762000000', 'H', ' Rec. financiero {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaRetIRPF', '473000000', 'D', ' Retención {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaRetencion', '430900000', 'D', ' Retención garantía {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaHipoteca', '170000000', 'D', ' Hipoteca {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaHipotecaCliente', '430000000', 'H', ' Hipoteca {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaBanco', '572000000', 'D', ' Cobro {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaClienteCobro', '430000000', 'H', ' Cobro {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'ApuntesCompensacionEntregasCuentaVencimiento', '438000000', 'D', ' Entrega a cuenta {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'ApuntesCompensacionEntregasCuentaFactura', '438000000', 'D', ' Entrega a cuenta {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaMercancia', '610000000', 'D', ' Coste {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaPendiente', '432000000', 'H', ' Coste {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaPendienteFV', '610000000', 'D', ' Coste {NFactura}', true),
+    ('FV073', 'FacturaVenta', 'CuentaMercanciaFV', '300000000', 'H', ' Coste {NFactura}', true)
+ON CONFLICT DO NOTHING;
