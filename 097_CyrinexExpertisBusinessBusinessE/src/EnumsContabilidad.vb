@@ -6,11 +6,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
     ''' payments 3 (the bank reconciliation screen filters them by number), closing entries 8 and
     ''' re-opening entries 10 (the journal's delete rule and the opening proposal read them by
     ''' number), purchase invoices 13, and 47 to 49 the closing and settlement types that the
-    ''' journal never lets a user delete. The sales invoice posting names its type Normal.
+    ''' journal never lets a user delete. The sales invoice posting names its type Normal, and the
+    ''' VAT settlement's (the VAT close) Apunte.
     ''' </summary>
     Public Enum enumDiarioTipoApunte
         Manual = 0
-        Apunte = 0
         enDATManual = 0
         tbAsiento = 0
         FacturaVenta = 1
@@ -97,6 +97,7 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         AsientoDeRegularizacionDeGrupos8y9 = 47
         ApteCierreBalances = 48
         Liquidacion = 49
+        Apunte = 49
         ApteConversion = 50
         Est_Apuntes = 51
         PasoAMaterial = 52
@@ -374,9 +375,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         RiesgoDeuda = 4
     End Enum
 
-    ''' <summary>Entry type of the consolidation entries (closing entry type).</summary>
+    ''' <summary>
+    ''' Entry type of the VAT settlement's entry, which the VAT close looks for in a period and
+    ''' removes when undone (enumDiarioTipoApunte.Liquidacion, the type the close posts it with).
+    ''' </summary>
     Public Enum enumConEntryType
-        enumConFAsiento = 8
+        enumConFAsiento = 49
     End Enum
 
     ''' <summary>Kind of a line of a balance template: C account, M ledger group.</summary>

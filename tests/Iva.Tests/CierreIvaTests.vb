@@ -1,7 +1,8 @@
 ' 015 CierreIva: the VAT close (Contabilidad > IVA > Cierre de IVA) on the seeded invoices of 2018 and
 ' 2019 (no accounting: the close goes by date alone); then the rules the close rests on: the VAT
 ' pending of each side, the stamping of a declaration and its undoing, and the renumbering of the
-' purchase invoices' VAT register numbers.
+' purchase invoices' VAT register numbers; with accounting, the settlement's entry (073
+' PrcContabilizacionCierreIVA, templates IVA073) and its offset of an earlier credit.
 <TestFixture()> Public Class CierreIvaTests
 
     Private Const Hasta As String = "2019-02-28"
@@ -227,6 +228,80 @@
             cie.Delete(cie.Filter(New StringFilterItem("IDEjercicio", ej)))
             e.Delete(e.SelOnPrimaryKey(ej))
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' With accounting the close also posts the settlement ("Generar asiento"): declared up to the
+    ''' date (declaration 6 of 2019, every exercise's invoices), the simulation (CISIMUCONT) shows the
+    ''' output VAT debited, the input VAT credited and the balance owed to the Treasury on its creditor
+    ''' account (CCLIQIVAA); Aceptar writes it to the exercise's journal, and undoing the close removes
+    ''' it with the declaration.
+    ''' </summary>
+    <Test()> Public Sub ConContabilidadElCierreContabilizaLaLiquidacionYDeshacerloLaQuita()
+        Dim antes As String = Parametro("CONTABIL", "1")
+        Dim ej As String = Today.Year.ToString()
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEjercicio", ej))
+        f.Add(New StringFilterItem("NDocumento", "6;2019"))
+        Try
+            Dim form As Form = Pantallas.Abrir("CIERREIVA")
+            Dim ejercicio As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboIDEjercicio")
+            ejercicio.Value = ej
+            Pantallas.Salir(ejercicio)
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "chkSoloEjercicioIndicado").Checked = False
+            Dim fecha As CalendarBox = Pantallas.Control(Of CalendarBox)(form, "cbxNuevoFDIVA")
+            fecha.Value = CDate(Hasta)
+            Pantallas.Salir(fecha)
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "txtNuevoADIVA").Text = "2019"
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "txtNuevoNDIVA").Text = "6"
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "chkActualizar").Checked = True
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "chkAsiento").Checked = True
+            Pantallas.Control(Of CalendarBox)(form, "cbxFechaAsiento").Value = Today
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "cmbAceptar").PerformClick(), DialogResult.OK)
+            CollectionAssert.AreEqual({"Proceso de cierre finalizado correctamente."}, textos)
+
+            Dim simulacion As FormBase = Pantallas.Abierto(Of FormBase)("CISIMUCONT")
+            Dim lineas As DataTable = Pantallas.Datos(Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(simulacion, "Grid"))
+            Dim asiento As Func(Of DataTable, String()) = Function(dt) (From r As DataRow In dt.Rows
+                                                                           Select CStr(r("IDCContable") & " " & r("DH") & " " & CDbl(r("ImpApunteA")).ToString("0.00", Globalization.CultureInfo.InvariantCulture))).ToArray()
+            CollectionAssert.AreEquivalent({"477000000 D 420.00", "472000000 H -315.00", "475000000 H -105.00"}, asiento(lineas))
+            textos = Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK)
+            CollectionAssert.IsEmpty(textos)
+            CollectionAssert.AreEquivalent({"477000000 D 420.00", "472000000 H -315.00", "475000000 H -105.00"}, asiento(New DiarioContable().Filter(f)))
+            Assert.AreEqual(6, Venta(150001)("NDeclaracionIVA"))
+
+            ' The exercise chosen again shows its last declaration, which the toolbar undoes.
+            ejercicio.Value = ej
+            Pantallas.Salir(ejercicio)
+            textos = Pantallas.Responder(Sub() Pantallas.Comando(form, "DeshacerCierre1"), DialogResult.Yes)
+            Assert.AreEqual("Cierre deshecho.", textos.Last(), String.Join(" | ", textos))
+            Assert.AreEqual(0, New DiarioContable().Filter(f).Rows.Count)
+            Assert.IsTrue(IsDBNull(Venta(150001)("NDeclaracionIVA")))
+        Finally
+            Restaurar("CONTABIL", antes)
+            Deshacer(2019, 6)
+            Dim d As New DiarioContable
+            d.Delete(d.Filter(f))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The settlement of a declaration that offsets an earlier credit (CierreIva's "Compensar", as
+    ''' its Aceptar hands it to the simulation: PrcContabilizacionCierreIVA): the seeded declaration
+    ''' 4 of 2018 owes 63 (84 output, 21 input); 20 offset leave the Treasury's debtor account
+    ''' (CCLIQIVAD) and the 43 left are owed on its creditor account.
+    ''' </summary>
+    <Test()> Public Sub LaLiquidacionQueCompensaSaldaLaHaciendaDeudoraYDebeElResto()
+        Dim info As New DataSimulacionContableInfoCierreIVA
+        info.IDEjercicio = Today.Year.ToString()
+        info.FechaApunte = Today
+        info.AñoDeclaracion = 2018
+        info.NumeroDeclaracion = 4
+        info.Compensar = True
+        info.ImporteCompensar = 20
+        Dim simulacion As ResultContabilizacion = DirectCast(New DataEngine().RunProcess(GetType(PrcContabilizacionCierreIVA), New DataPrcContabilizacionCierreIVA(info)), ResultContabilizacion)
+        CollectionAssert.AreEquivalent({"477000000 D 84", "472000000 H -21", "470000000 H -20", "475000000 H -43"},
+                                       (From r As DataRow In simulacion.Asientos.Rows Select CStr(r("IDCContable") & " " & r("DH") & " " & CDbl(r("ImpApunteA")))).ToArray())
     End Sub
 
 End Class

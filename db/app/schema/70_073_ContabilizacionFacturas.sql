@@ -110,3 +110,48 @@ SELECT fl."IDFactura", fl."IDLineaFactura", al."IDLineaAlbaran", CAST(NULL AS bo
   LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = al."IDArticulo"
   LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia"
  WHERE coalesce(al."Contabilizado", 0) <> 0 AND fl."PrecioCosteA" IS NOT NULL;
+
+-- ------------------------------------------------------------------------ the VAT close posting
+-- The VAT of the invoices of a declaration (AñoDeclaracionIVA, NDeclaracionIVA, stamped by the
+-- close), by account: the VAT type's input or output account, the template's where it has none.
+-- As the close counts it (EjercicioContable.IvaSoportado, IvaRepercutido), the VAT charged to
+-- oneself (ImpSinRepercutirA) is input and output at once, and so is the intra-community VAT.
+CREATE OR REPLACE VIEW "vNegEnlaceContableCierreIVASoportado" AS
+SELECT c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCSoportado" AS "IDCContable",
+       sum(coalesce(b."ImpIvaA", 0) + coalesce(b."ImpREA", 0) + coalesce(b."ImpSinRepercutirA", 0)) AS "ImporteIvaA",
+       sum((coalesce(b."ImpIva", 0) + coalesce(b."ImpRE", 0)) * coalesce(c."CambioB", 0)) AS "ImporteIvaB"
+  FROM "tbFacturaCompraCabecera" c
+  JOIN "tbFacturaCompraBaseImponible" b ON b."IDFactura" = c."IDFactura"
+  LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+ GROUP BY c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCSoportado";
+
+CREATE OR REPLACE VIEW "vNegEnlaceContableCierreIVASoportadoIntrastat" AS
+SELECT c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCSoportado" AS "IDCContable",
+       sum(coalesce(b."ImpIntrastatA", 0)) AS "ImpIntrastatA", CAST(0 AS double precision) AS "ImpIntrastatB"
+  FROM "tbFacturaCompraCabecera" c
+  JOIN "tbFacturaCompraBaseImponible" b ON b."IDFactura" = c."IDFactura"
+  LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+ GROUP BY c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCSoportado";
+
+CREATE OR REPLACE VIEW "vNegEnlaceContableCierreIVARepercutido" AS
+SELECT d."AñoDeclaracionIVA", d."NDeclaracionIVA", d."IDCContable", sum(d."ImporteIvaA") AS "ImporteIvaA", sum(d."ImporteIvaB") AS "ImporteIvaB"
+  FROM (SELECT c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCRepercutido" AS "IDCContable",
+               coalesce(b."ImpIvaA", 0) + coalesce(b."ImpREA", 0) AS "ImporteIvaA",
+               (coalesce(b."ImpIva", 0) + coalesce(b."ImpRE", 0)) * coalesce(c."CambioB", 0) AS "ImporteIvaB"
+          FROM "tbFacturaVentaCabecera" c
+          JOIN "tbFacturaVentaBaseImponible" b ON b."IDFactura" = c."IDFactura"
+          LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+        UNION ALL
+        SELECT c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCRepercutido", coalesce(b."ImpSinRepercutirA", 0), 0
+          FROM "tbFacturaCompraCabecera" c
+          JOIN "tbFacturaCompraBaseImponible" b ON b."IDFactura" = c."IDFactura"
+          LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva") d
+ GROUP BY d."AñoDeclaracionIVA", d."NDeclaracionIVA", d."IDCContable";
+
+CREATE OR REPLACE VIEW "vNegEnlaceContableCierreIVARepercutidoIntrastat" AS
+SELECT c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCRepercutido" AS "IDCContable",
+       sum(coalesce(b."ImpIntrastatA", 0)) AS "ImpIntrastatA", CAST(0 AS double precision) AS "ImpIntrastatB"
+  FROM "tbFacturaCompraCabecera" c
+  JOIN "tbFacturaCompraBaseImponible" b ON b."IDFactura" = c."IDFactura"
+  LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
+ GROUP BY c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCRepercutido";

@@ -38,3 +38,24 @@ INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable
     ('FV073', 'FacturaVenta', 'CuentaPendienteFV', '610000000', 'D', ' Coste {NFactura}', true),
     ('FV073', 'FacturaVenta', 'CuentaMercanciaFV', '300000000', 'H', ' Coste {NFactura}', true)
 ON CONFLICT DO NOTHING;
+
+-- The VAT close (PrcCrearAsientoCierreIVA): the input VAT is credited and the output VAT debited;
+-- an earlier credit offset leaves the Treasury's debtor account (CCLIQIVAD, whatever the template
+-- says); the balance goes to the debtor or the creditor account (CCLIQIVAA).
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+SELECT to_char(now(), 'YYYY'), c, d, true
+  FROM (VALUES ('472000000', 'H.P. IVA soportado'), ('472200000', 'H.P. IVA soportado intracomunitario'),
+               ('477000000', 'H.P. IVA repercutido'), ('477200000', 'H.P. IVA repercutido intracomunitario'),
+               ('470000000', 'H.P. deudora por IVA'), ('475000000', 'H.P. acreedora por IVA')) v(c, d)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('IVA073', 'CierreIVA', 'CuentaSoportado', '472000000', 'H', 'IVA soportado', true),
+    ('IVA073', 'CierreIVA', 'CuentaSoportadoIntrastat', '472200000', 'H', 'IVA soportado intracomunitario', true),
+    ('IVA073', 'CierreIVA', 'CuentaRepercutido', '477000000', 'D', 'IVA repercutido', true),
+    ('IVA073', 'CierreIVA', 'CuentaRepercutidoIntrastat', '477200000', 'D', 'IVA repercutido intracomunitario', true),
+    ('IVA073', 'CierreIVA', 'CuentaCompensar', '470000000', 'H', 'Compensación', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbparametro (idparametro, descparametro, valor) VALUES
+    ('CCLIQIVAD', 'Cuenta de la Hacienda deudora en la liquidación del IVA', '470000000'),
+    ('CCLIQIVAA', 'Cuenta de la Hacienda acreedora en la liquidación del IVA', '475000000')
+ON CONFLICT DO NOTHING;
