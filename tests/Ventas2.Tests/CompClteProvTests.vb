@@ -2,7 +2,8 @@ Imports Cyrinex.Expertis.Application.ERP.CompClteProv
 
 ' 103 CompClteProv: CICompClteProv (Ventas > Cobros > Compensación de Cobros y Pagos), the pending
 ' collections of a customer beside the pending payments of its linked supplier (seeded C103/P103 in
-' db/app/seed/50_103_CompClteProv.sql), and the split of a collection into dues (frmDesglose).
+' db/app/seed/50_103_CompClteProv.sql), the split of a collection into dues (frmDesglose), and the
+' compensation's entry (073 PrcContabilizacionCompensacion, templates CMP073).
 <TestFixture()> Public Class CompClteProvTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -114,6 +115,47 @@ Imports Cyrinex.Expertis.Application.ERP.CompClteProv
         Dim hecho As DataRow = New Pago().Filter(New StringFilterItem("NFactura", "FC-T" & dr("IDPago"))).Rows(0)
         Assert.AreEqual("P103", hecho("IDProveedor"))
         Assert.AreEqual(New Date(2026, 11, 30), CDate(hecho("FechaVencimiento")))
+    End Sub
+
+    ''' <summary>
+    ''' The compensation posted ("Compensación" on the collection FV-C103-1 and the payment FC-P103-1,
+    ''' both of 300, dated today): the simulation (CISIMUCONT) debits the supplier's account and
+    ''' credits the customer's (templates CMP073 with the dues' accounts); Aceptar writes the entry to
+    ''' the journal and both dues are left posted.
+    ''' </summary>
+    <Test()> Public Sub LaCompensacionContabilizaElPagoContraElCobro()
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("IDDocumento", 1030001))
+        f.Add(New NumberFilterItem("IDTipoApunte", CInt(enumDiarioTipoApunte.Compensacion)))
+        Dim cobro As DataTable = New Cobro().SelOnPrimaryKey(1030001)
+        Dim pago As DataTable = New Pago().SelOnPrimaryKey(1030001)
+        Try
+            Dim form As CIMntoBase = Consultar()
+            Dim cobros As Grid = Pantallas.Control(Of Grid)(form, "jngCobros")
+            Dim pagos As Grid = Pantallas.Control(Of Grid)(form, "jngPagos")
+            cobros.CheckRecord(Pantallas.Fila(cobros, "IDCobro", "1030001"))
+            pagos.CheckRecord(Pantallas.Fila(pagos, "IDPago", "1030001"))
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Compensación", Function(d As Form, texto As String) DialogResult.OK)
+            CollectionAssert.AreEqual({"Fecha del Asiento"}, textos)
+
+            Dim simulacion As FormBase = Pantallas.Abierto(Of FormBase)("CISIMUCONT")
+            Dim asiento As Func(Of DataTable, String()) = Function(dt) (From r As DataRow In dt.Rows
+                                                                           Select CStr(r("IDCContable") & " " & r("DH") & " " & CDbl(r("ImpApunteA")))).ToArray()
+            CollectionAssert.AreEquivalent({"400000103 D 300", "430000103 H -300"}, asiento(Pantallas.Datos(Pantallas.Campo(Of GridEX)(simulacion, "Grid"))))
+            textos = Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK)
+            CollectionAssert.IsEmpty(textos)
+            CollectionAssert.AreEquivalent({"400000103 D 300", "430000103 H -300"}, asiento(New Cyrinex.Expertis.Business.Financiero.DiarioContable().Filter(f)))
+            Assert.AreEqual(CInt(enumContabilizado.Contabilizado), CInt(New Cobro().SelOnPrimaryKey(1030001).Rows(0)("Contabilizado")))
+            Assert.AreEqual(CInt(enumContabilizado.Contabilizado), CInt(New Pago().SelOnPrimaryKey(1030001).Rows(0)("Contabilizado")))
+        Finally
+            Dim diario As New Cyrinex.Expertis.Business.Financiero.DiarioContable
+            diario.Delete(diario.Filter(f))
+            For Each dt As DataTable In {cobro, pago}
+                dt.Rows(0).SetModified()
+            Next
+            Call New Cobro().Update(cobro)
+            Call New Pago().Update(pago)
+        End Try
     End Sub
 
 End Class

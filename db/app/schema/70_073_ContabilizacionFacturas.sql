@@ -155,3 +155,30 @@ SELECT c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCRepercutido" AS "IDCCon
   JOIN "tbFacturaCompraBaseImponible" b ON b."IDFactura" = c."IDFactura"
   LEFT JOIN "tbMaestroTipoIva" t ON t."IDTipoIva" = b."IDTipoIva"
  GROUP BY c."AñoDeclaracionIVA", c."NDeclaracionIVA", t."CCRepercutido";
+
+-- ---------------------------------------------------------- the compensation of collections and payments
+-- What the posting writes back on the collections and payments (PrcAddApuntesCompensacion.
+-- ActualizarPagosCobros; PrcAddApuntesFV on an invoice's collections): the exercise and date each
+-- was posted in and its grouping by state.
+ALTER TABLE "tbCobro" ADD COLUMN IF NOT EXISTS "IDEjercicio" varchar(10);
+ALTER TABLE "tbCobro" ADD COLUMN IF NOT EXISTS "FechaContabilizacion" timestamp;
+ALTER TABLE "tbCobro" ADD COLUMN IF NOT EXISTS "IDAgrupacion" varchar(10);
+ALTER TABLE "tbPago" ADD COLUMN IF NOT EXISTS "IDEjercicio" varchar(10);
+ALTER TABLE "tbPago" ADD COLUMN IF NOT EXISTS "FechaContabilizacion" timestamp;
+ALTER TABLE "tbPago" ADD COLUMN IF NOT EXISTS "IDAgrupacion" varchar(10);
+
+-- The payments and the collections ticked in CICompClteProv (its grids' server checks, under one
+-- IDProcess each): each due's amount in currency A on its account (Cuenta), and its posting state.
+CREATE OR REPLACE VIEW "SimulacionContableCompClteProvPago" AS
+SELECT k."IdProcess" AS "IDProcess", p."IDPago", p."IDPago" AS "IDDocumento", p."NFactura" AS "NDocumento", p."NFactura",
+       p."IDProveedor", coalesce(p."Contabilizado", 0) AS "Contabilizado", p."CContable" AS "Cuenta",
+       p."ImpVencimientoA", p."ImpVencimientoB", p."CambioB", p."FechaVencimiento"
+  FROM "xNumericCheck" k
+  JOIN "tbPago" p ON p."IDPago" = k."IdEnlace";
+
+CREATE OR REPLACE VIEW "SimulacionContableCompClteProvCobro" AS
+SELECT k."IdProcess" AS "IDProcess", c."IDCobro", c."IDCobro" AS "IDDocumento", c."NFactura" AS "NDocumento", c."NFactura",
+       c."IDCliente", coalesce(c."Contabilizado", 0) AS "Contabilizado", c."CContable" AS "Cuenta",
+       c."ImpVencimientoA", c."ImpVencimientoB", c."CambioB", c."FechaVencimiento"
+  FROM "xNumericCheck" k
+  JOIN "tbCobro" c ON c."IDCobro" = k."IdEnlace";

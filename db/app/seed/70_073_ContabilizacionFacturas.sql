@@ -59,3 +59,19 @@ INSERT INTO tbparametro (idparametro, descparametro, valor) VALUES
     ('CCLIQIVAD', 'Cuenta de la Hacienda deudora en la liquidación del IVA', '470000000'),
     ('CCLIQIVAA', 'Cuenta de la Hacienda acreedora en la liquidación del IVA', '475000000')
 ON CONFLICT DO NOTHING;
+
+-- The compensation (PrcCrearAsientoCompensacion): the supplier's payments are debited and the
+-- customer's collections credited, each on its due's account (the seeded C103/P103's are added);
+-- a difference between them goes to a loss or a gain.
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+SELECT to_char(now(), 'YYYY'), c, d, true
+  FROM (VALUES ('400000000', 'Proveedores'), ('430000000', 'Clientes'),
+               ('659000000', 'Otras pérdidas en gestión corriente'), ('759000000', 'Ingresos por servicios diversos'),
+               ('430000103', 'Suministros Cruzados S.L. (cliente)'), ('400000103', 'Suministros Cruzados S.L. (proveedor)')) v(c, d)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('CMP073', 'Compensacion', 'CuentaProveedor', '400000000', 'D', ' {NFactura}', true),
+    ('CMP073', 'Compensacion', 'CuentaCliente', '430000000', 'H', ' {NFactura}', true),
+    ('CMP073', 'Compensacion', 'CuentaNegativa', '659000000', 'D', ' Diferencia', true),
+    ('CMP073', 'Compensacion', 'CuentaPositiva', '759000000', 'H', ' Diferencia', true)
+ON CONFLICT DO NOTHING;
