@@ -73,8 +73,10 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     proceso = GetType(PrcAddApuntesMovtoStocks) : data = New DataPrcAddApuntes(dtApuntes, dtAnalitica)
                 Case enumTipoContabilizacion.PrcContabOFControl
                     proceso = GetType(PrcAddApuntesOFControl) : data = New DataPrcAddApuntesOFControl(dtApuntes, dtAnalitica, mlstProduccionCantidad)
-                Case enumTipoContabilizacion.PrcContabAV, enumTipoContabilizacion.PrcContabACompra, enumTipoContabilizacion.PrcContabACProvision
+                Case enumTipoContabilizacion.PrcContabAV, enumTipoContabilizacion.PrcContabACProvision
                     proceso = GetType(PrcAddApuntesAlbaranVenta) : data = New DataPrcAddApuntesAlbaran(dtApuntes, dtAnalitica)
+                Case enumTipoContabilizacion.PrcContabACompra
+                    proceso = GetType(PrcAddApuntesAlbaranCompra) : data = New DataPrcAddApuntesAlbaran(dtApuntes, dtAnalitica)
                 Case Else
                     ' The entries of the other kinds (distributed and predefined entries, currency
                     ' regularisation, recalculation) carry no document to update.

@@ -70,7 +70,7 @@ Public Class PrcContabilizacionAlbaranCompra
           ' Only the first view row of each line is posted.
           row = rows(0)
           Dim dFecha As Nullable(Of Date) = Nothing
-          Dim tipoAsiento As enumDiarioTipoApunte = enumDiarioTipoApunte.DiaCompras
+          Dim tipoAsiento As enumDiarioTipoApunte = enumDiarioTipoApunte.AlbaranCompra
           ' A line with no delivery-note date is posted with today's date and fiscal year.
           Dim dtFecha As Date = Nz(row("FechaAlbaran"), Today)
           Dim sIDEjercicio As String = String.Empty

@@ -75,6 +75,32 @@
         Return New DataEngine().Filter("tbDiarioContable", f).Rows.Count
     End Function
 
+    ''' <summary>
+    ''' Runs the posting action of the screen on the ticked rows: the accounting simulation it opens
+    ''' (CISIMUCONT) and the lines it shows. A message on the way fails the test.
+    ''' </summary>
+    Private Shared Function Simular(ByVal form As FormBase, ByVal accion As String, ByRef asiento As DataTable) As Form
+        Dim textos As List(Of String) = Ayudas.Accion(form, accion, Function(t As String) DialogResult.OK)
+        Assert.IsEmpty(textos)
+        Dim simulacion As Form = ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+        asiento = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+        Return simulacion
+    End Function
+
+    ''' <summary>The one line of the simulated entries on this account and side, of this amount.</summary>
+    Private Shared Sub Apunte(ByVal asiento As DataTable, ByVal documento As Integer, ByVal cuenta As String, ByVal dh As String, ByVal importe As Double)
+        Dim lineas As List(Of DataRow) = asiento.AsEnumerable().Where(Function(r) CInt(r("IDDocumento")) = documento AndAlso CStr(r("IDCContable")) = cuenta).ToList()
+        Assert.AreEqual(1, lineas.Count, cuenta)
+        Assert.AreEqual(dh, CStr(lineas(0)("DH")), cuenta)
+        Assert.AreEqual(importe, CDbl(lineas(0)(If(dh = "D", "ImpDebeA", "ImpHaberA"))), 0.001, cuenta)
+    End Sub
+
+    ''' <summary>Aceptar of the simulation: its entries go to the journal and it closes, with no message.</summary>
+    Private Shared Sub Aceptar(ByVal simulacion As Form)
+        Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+        Assert.IsTrue(simulacion.IsDisposed OrElse Not simulacion.Visible)
+    End Sub
+
     <Test()> Public Sub CIContaACMuestraLoPendienteYDescontabilizaUnaLinea()
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAAC"), CIMnto)
         Ayudas.Control(Of AdvSearch)(form, "AdvIdProveedor").Text = "A4PROV"
@@ -157,6 +183,37 @@
         ' Nothing checked: nothing to post.
         Dim textos As List(Of String) = Ayudas.Accion(form, "Contabilizar", Function(t As String) DialogResult.OK)
         Assert.AreEqual(New String() {"No hay datos para contabilizar."}, textos.ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' CICONTAAC "Contabilizar" on the special line received from PRV073 (5 chairs at 12): the goods
+    ''' on the stock account of the article's family against the supplier's notes pending invoicing (the
+    ''' template's account, the supplier having none); Aceptar writes them as a purchase delivery note's
+    ''' entry and marks the line posted, and "Descontabilizar" removes them.
+    ''' </summary>
+    <Test()> Public Sub CIContaACContabilizaUnaLineaEspecialYLaDescontabiliza()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAAC"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "AdvIdProveedor").Text = "PRV073"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Marcar(form, "IDLineaAlbaran", "9610021")
+        Dim asiento As DataTable = Nothing
+        Dim simulacion As Form = Simular(form, "Contabilizar", asiento)
+        Assert.AreEqual(2, asiento.Rows.Count)
+        Apunte(asiento, 9610021, "300000073", "D", 60)
+        Apunte(asiento, 9610021, "400900001", "H", 60)
+
+        Aceptar(simulacion)
+        Assert.AreEqual(2, Apuntes(9610021, enumDiarioTipoApunte.AlbaranCompra))
+        Assert.AreEqual(CInt(enumContabilizado.Contabilizado), CInt(New AlbaranCompraLinea().SelOnPrimaryKey(9610021).Rows(0)("Contabilizado")))
+
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Contabilizado))
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Marcar(form, "IDLineaAlbaran", "9610021")
+        Dim filas As Integer
+        Assert.IsEmpty(Descontabilizar(form, "Descontabilizar", filas))
+        Assert.AreEqual(2, filas)
+        Assert.AreEqual(0, Apuntes(9610021, enumDiarioTipoApunte.AlbaranCompra))
+        Assert.AreEqual(CInt(enumContabilizado.NoContabilizado), CInt(New AlbaranCompraLinea().SelOnPrimaryKey(9610021).Rows(0)("Contabilizado")))
     End Sub
 
     ''' <summary>

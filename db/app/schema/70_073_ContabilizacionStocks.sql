@@ -1,0 +1,16 @@
+-- 073 Financiero: the postings of the stock documents of the permanent inventory, each opened in
+-- the accounting simulation (CISIMUCONT) from its screen; the accounts the views give no value for
+-- are taken from the posting templates (db/app/seed/70_073_ContabilizacionStocks.sql).
+
+-- A purchase delivery note line to post (039 CICONTAAC "Contabilizar"; PrcContabilizacionAlbaranCompra):
+-- its note's number, date and exchange rate, its states and whether it is special, its amount in
+-- currency A, the stock account of the article's family and the supplier's account.
+CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAC" AS
+    SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDProveedor", l."IDArticulo", l."IDAlmacen",
+           l."QServida", l."Importe", l."ImporteA", l."EstadoStock", l."EstadoFactura", l."Especial", l."Contabilizado",
+           l."IDObra", c."CambioB", f."CCStocks" AS "CCMercancia", p."CCProveedor"
+      FROM "tbAlbaranCompraLinea" l
+      JOIN "tbAlbaranCompraCabecera" c ON c."IDAlbaran" = l."IDAlbaran"
+      LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";
