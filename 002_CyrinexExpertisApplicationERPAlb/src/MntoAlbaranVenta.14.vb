@@ -248,20 +248,19 @@ Partial Public Class MntoAlbaranVenta
 #Region " Funciones para comprobar el estado "
 
     Private Function ComprobarContabilizado(ByVal linea As DataRow) As Boolean
-        ' Returns True when Contabilizado is null or equals ssNo. ComprobarContabilizado2
-        ' gives the same result.
+        ' Returns True when Contabilizado is null or equals ssNo: the line is still to post.
         Return Not ((Not linea.IsNull("Contabilizado") AndAlso linea("Contabilizado") <> enumContabilizado.ssNo))
 
     End Function
 
     Private Function ComprobarEstadoFactura(ByVal linea As DataRow) As Boolean
-        ' Returns True when EstadoFactura is null or differs from NO.
-        Return Not ((Not linea.IsNull("EstadoFactura") AndAlso linea("EstadoFactura") = enumavlEstadoFactura.NO))
+        ' Returns True when EstadoFactura is null or NO: the line is not invoiced.
+        Return Not ((Not linea.IsNull("EstadoFactura") AndAlso linea("EstadoFactura") <> enumavlEstadoFactura.NO))
     End Function
 
     Private Function ComprobarEstadoStock(ByVal linea As DataRow) As Boolean
-        ' Returns True when EstadoStock is null or differs from Preparado.
-        Return Not ((Not linea.IsNull("EstadoStock") AndAlso linea("EstadoStock") = enumavlEstadoStock.Preparado))
+        ' Returns True when EstadoStock is null or Preparado: the line's stock has moved.
+        Return Not ((Not linea.IsNull("EstadoStock") AndAlso linea("EstadoStock") <> enumavlEstadoStock.Preparado))
     End Function
 
     Private Function ComprobarLineaConExpedicion(ByVal linea As DataRow) As Boolean
@@ -272,7 +271,8 @@ Partial Public Class MntoAlbaranVenta
     End Function
 
     Private Function ComprobarContabilizado2(ByVal linea As DataRow) As Boolean
-        Return Not ((Not linea.IsNull("Contabilizado") AndAlso Not linea("Contabilizado") = enumContabilizado.ssNo))
+        ' Returns True when Contabilizado is set and not ssNo: the line is posted.
+        Return (Not linea.IsNull("Contabilizado") AndAlso Not linea("Contabilizado") = enumContabilizado.ssNo)
     End Function
 
 #End Region

@@ -70,7 +70,7 @@ Public Class PrcContabilizacionAlbaranVenta
           linea = lineas(0)
 
           Dim FechaFactura As Nullable(Of Date) = Nothing
-          Dim tipoApunte As enumDiarioTipoApunte = enumDiarioTipoApunte.Venta
+          Dim tipoApunte As enumDiarioTipoApunte = enumDiarioTipoApunte.Albaran_de_Venta
           If linea("Contabilizado") <> enumContabilizado.No AndAlso fContabilizado.HasValue AndAlso (fContabilizado <> 0) Then
             tipoApunte = enumDiarioTipoApunte.Abono
             If linea("EstadoFactura") <> enumavlEstadoFactura.NO Then

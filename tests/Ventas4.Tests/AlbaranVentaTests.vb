@@ -201,6 +201,68 @@
         CollectionAssert.AreEqual({IDAlbaran}, (From r As DataRow In filas.Rows Select CInt(r("NumericLink"))).ToList())
     End Sub
 
+    ''' <summary>
+    ''' With the permanent inventory (parameter INVPERMAN) a line is posted and unposted from the note's
+    ''' grid: "Contabilizar Linea Albarán" on AV073-1's line (3 chairs costing 20, not invoiced, its stock
+    ''' moved) opens the accounting simulation with the customer's notes pending invoicing (the
+    ''' template's account) against the stock account of the article's family, both at cost; Aceptar
+    ''' writes the entry as a sales delivery note's and marks the line posted; "Descontabilizar Linea
+    ''' Albarán" removes it (db/app/seed/70_073_ContabilizacionStocks.sql).
+    ''' </summary>
+    <Test()> Public Sub LaLineaSeContabilizaASuCosteYSeDescontabilizaDesdeElAlbaran()
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        Dim antes As Object = p.ObtenerPredeterminado("INVPERMAN")
+        Dim param As DataTable = p.SelOnPrimaryKey("INVPERMAN")
+        If param.Rows.Count = 0 Then
+            param = p.AddNew()
+            param.Rows.Add(param.NewRow())
+            param.Rows(0)("IDParametro") = "INVPERMAN"
+        End If
+        param.Rows(0)("Valor") = "1"
+        p.Update(param)
+        Try
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9610001}))
+            Dim grid As Grid = Lineas(form)
+            grid.Row = Pantallas.Fila(grid, "IDLineaAlbaran", "9610011")
+            Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(grid, "Contabilizar Linea Albarán").Invoke())
+            Dim simulacion As Form = ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+            Dim asiento As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+            Assert.AreEqual(2, asiento.Rows.Count)
+            Dim cliente As DataRow = asiento.Select("IDCContable = '430900001'")(0)
+            Dim mercancia As DataRow = asiento.Select("IDCContable = '300000073'")(0)
+            Assert.AreEqual("D", cliente("DH"))
+            Assert.AreEqual(60.0, CDbl(cliente("ImpDebeA")), 0.001)
+            Assert.AreEqual("H", mercancia("DH"))
+            Assert.AreEqual(60.0, CDbl(mercancia("ImpHaberA")), 0.001)
+
+            CollectionAssert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar")))
+            Dim f As New Filter
+            f.Add(New NumberFilterItem("IDDocumento", 9610011))
+            f.Add(New NumberFilterItem("IDTipoApunte", CInt(enumDiarioTipoApunte.Albaran_de_Venta)))
+            Assert.AreEqual(2, New DataEngine().Filter("tbDiarioContable", f).Rows.Count)
+            Assert.AreEqual(CInt(enumContabilizado.Contabilizado), CInt(New AlbaranVentaLinea().SelOnPrimaryKey(9610011).Rows(0)("Contabilizado")))
+
+            grid.Row = Pantallas.Fila(grid, "IDLineaAlbaran", "9610011")
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(grid, "Descontabilizar Linea Albarán").Invoke(),
+                Function(dialogo As Form, texto As String)
+                    If dialogo.Name.StartsWith("frmDescontabilizar") Then Pantallas.Control(Of System.Windows.Forms.Button)(dialogo, "cmdAceptar").PerformClick()
+                    Return DialogResult.OK
+                End Function)
+            CollectionAssert.AreEqual({"Descontabilización Albaranes"}, textos)
+            Assert.AreEqual(0, New DataEngine().Filter("tbDiarioContable", f).Rows.Count)
+            Assert.AreEqual(CInt(enumContabilizado.NoContabilizado), CInt(New AlbaranVentaLinea().SelOnPrimaryKey(9610011).Rows(0)("Contabilizado")))
+        Finally
+            param = p.SelOnPrimaryKey("INVPERMAN")
+            If antes Is Nothing Then
+                p.Delete(param)
+            Else
+                param.Rows(0)("Valor") = antes
+                p.Update(param)
+            End If
+        End Try
+    End Sub
+
     <Test()> Public Sub LasEtiquetasDeCajaDeUnAlbaranSonSusBultosPorCantidad()
         ' The packing list of note AV-E099 (db/app/seed of 099 Etiquetas): boxes of 10, 10 and 5 of its line.
         Dim cajas As DataTable = New DataEngine().Filter("vFrmAlbaranVentaBultoCaja", New NumberFilterItem("IDAlbaran", 990991), Nothing, "CantidadET DESC", False, False)

@@ -93,6 +93,10 @@ CREATE OR REPLACE VIEW "frmMntoAlbaranVenta" AS
     LEFT JOIN "tbFacturaCompraCabecera" fd ON fd."IDFactura" = c."IDFacturaDespacho"
     LEFT JOIN "tbFacturaCompraCabecera" fo ON fo."IDFactura" = c."IDFacturaOtros";
 
+-- The credit line a line was credited by, which the screen's posting actions leave out (with the
+-- permanent inventory).
+ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "IdLineaAlbaranAbono" integer;
+
 -- The note's lines: their article's lot and serial management, the lots they go out in, the project
 -- and work they serve, and the state of their invoicing (estado).
 CREATE OR REPLACE VIEW "VFrmMntoAlbaranVentaLinea" AS

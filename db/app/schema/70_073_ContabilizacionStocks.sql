@@ -14,3 +14,18 @@ CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAC" AS
       LEFT JOIN "tbMaestroProveedor" p ON p."IDProveedor" = c."IDProveedor"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
       LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";
+
+-- A sales delivery note line to post (002 MALB "Contabilizar Linea Albarán", 039 CICONTAAV
+-- "Contabilizar"; PrcContabilizacionAlbaranVenta): its note's number, date and exchange rate, its
+-- states, its cost (the quantity served at the line's cost price), the customer's account of the
+-- notes pending invoicing and the stock account of the article's family.
+CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAV" AS
+    SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCliente", l."IDArticulo", l."IDAlmacen",
+           l."QServida", l."EstadoStock", l."EstadoFactura", l."Contabilizado", l."IDObra", c."CambioB",
+           coalesce(l."QServida", 0) * coalesce(l."PrecioCosteA", 0) AS "Coste",
+           cl."CCClientePdte" AS "CuentaCliente", f."CCStocks" AS "CuentaMercancia"
+      FROM "tbAlbaranVentaLinea" l
+      JOIN "tbAlbaranVentaCabecera" c ON c."IDAlbaran" = l."IDAlbaran"
+      LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";

@@ -29,3 +29,24 @@ VALUES (9610002, 'AC073-1', date_trunc('year', now()) + interval '2 months', 'PR
 INSERT INTO tbalbarancompralinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idalmacen, qservida, precio, importe,
                                   importea, importeb, estadostock, estadofactura, especial, contabilizado)
 VALUES (9610021, 9610002, 'ART073', 'Silla', 'A4ALM', 5, 12, 60, 60, 60, 1, 0, true, 0);
+
+-- The sales delivery notes (002 MALB "Contabilizar Linea Albarán", 039 CICONTAAV "Contabilizar"): the
+-- customer's notes pending invoicing against the goods out of the stock account, at cost, as entries
+-- of a sales delivery note.
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+VALUES (to_char(now(), 'YYYY'), '430900001', 'Clientes, facturas pendientes de formalizar', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestrotipoapunte (idtipoapunte, desctipoapunte, sistema) VALUES (15, 'Albarán de venta', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('STK073', 'AlbaranVenta', 'CuentaCliente', '430900001', 'D', ' Cliente', true),
+    ('STK073', 'AlbaranVenta', 'CuentaMercancia', '300000001', 'H', ' Mercancía', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestrocliente (idcliente, desccliente) VALUES ('CLI073', 'Sillas del Este');
+
+-- A line served to CLI073, not invoiced, not posted: 3 chairs sold at 50, costing 20.
+INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, idtipoalbaran, fechaalbaran, idcliente, idmoneda, cambioa, cambiob)
+VALUES (9610001, 'AV073-1', 'V002V', date_trunc('year', now()) + interval '2 months', 'CLI073', 'EUR', 1, 1);
+INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idalmacen, qservida, precio, importe,
+                                 importea, importeb, preciocostea, estadostock, estadofactura, contabilizado)
+VALUES (9610011, 9610001, 'ART073', 'Silla', 'A4ALM', 3, 50, 150, 150, 150, 20, 1, 0, 0);
