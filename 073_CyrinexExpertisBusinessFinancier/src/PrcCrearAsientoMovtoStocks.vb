@@ -38,12 +38,14 @@ Public Class PrcCrearAsientoMovtoStocks
 
     <Task()> Public Shared Sub CuentaMercancia(ByVal doc As DocumentoAsientoContable, ByVal services As ServiceProvider)
         Dim pareja As String
-        ' Any entry type not listed leaves pareja as Nothing, and it is passed to
-        ' GetInfoPlantilla as it is.
+        ' The entries of the stock movements (PrcContabilizacionMovtoStocks) take the templates of
+        ' the goods coming in (positive adjustments) or going out (negative adjustments, returns to
+        ' the supplier, consumptions). Any entry type not listed leaves pareja as Nothing, and it
+        ' is passed to GetInfoPlantilla as it is.
         Select Case doc.AsientoCabecera.IDTipoApunte
-            Case enumDiarioTipoApunte.EntradaMercancia
+            Case enumDiarioTipoApunte.EntradaMercancia, enumDiarioTipoApunte.AjustesStocks
                 pareja = "MovtoInput"
-            Case enumDiarioTipoApunte.SalidaMercancia
+            Case enumDiarioTipoApunte.SalidaMercancia, enumDiarioTipoApunte.AjustesStocksNegativos, enumDiarioTipoApunte.DevolCompraStocks, enumDiarioTipoApunte.ConsumoStocks
                 pareja = "MovtoOutput"
             Case enumDiarioTipoApunte.SalidaMaterial
                 pareja = "SalidaMaterial"
@@ -111,9 +113,12 @@ Public Class PrcCrearAsientoMovtoStocks
         End If
     End Sub
     <Task()> Public Shared Sub CuentaIngresos(ByVal doc As DocumentoAsientoContable, ByVal services As ServiceProvider)
-        ' Income lines are created only for entry types other than these three, for example
-        ' EntradaMercancia.
+        ' Income lines are created only for the goods coming in, for example EntradaMercancia or
+        ' AjustesStocks: not for the goods going out nor the production types.
         If doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.SalidaMercancia OrElse
+           doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.AjustesStocksNegativos OrElse
+           doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.DevolCompraStocks OrElse
+           doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.ConsumoStocks OrElse
            doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.ProductoTerminado OrElse
            doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.SalidaMaterial Then Exit Sub
 
@@ -275,9 +280,11 @@ Public Class PrcCrearAsientoMovtoStocks
         ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf ProcesoContabilizacion.CrearAnalitica, data, services)
     End Sub
     <Task()> Public Shared Sub CuentaGastos(ByVal doc As DocumentoAsientoContable, ByVal services As ServiceProvider)
-        ' Expense lines are skipped for goods entries and for both production types, so they
-        ' are created for SalidaMercancia and any other types.
+        ' Expense lines are skipped for the goods coming in (EntradaMercancia, AjustesStocks)
+        ' and for both production types, so they are created for the goods going out and any
+        ' other types.
         If doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.EntradaMercancia OrElse
+           doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.AjustesStocks OrElse
            doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.ProductoTerminado OrElse
            doc.AsientoCabecera.IDTipoApunte = enumDiarioTipoApunte.SalidaMaterial Then Exit Sub
 

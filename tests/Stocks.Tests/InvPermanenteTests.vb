@@ -217,6 +217,43 @@
     End Sub
 
     ''' <summary>
+    ''' CICONTAMOVTOS "Contabilizar Movimientos" on the chair's positive adjustment (4 at 15) and output
+    ''' (2 at 15): the goods coming in on the stock account of the article's family against the
+    ''' variation of stocks (MovtoInput), the goods going out the other way round (MovtoOutput); Aceptar
+    ''' writes each movement's entry and marks it posted, "Descontabilizar Movimientos" removes them.
+    ''' </summary>
+    <Test()> Public Sub CIContaMovtosContabilizaLaEntradaYLaSalidaYLasDescontabiliza()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAMOVTOS"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "Articulo").Text = "ART073"
+        Ayudas.Control(Of AdvSearch)(form, "Almacen").Text = "A4ALM"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Marcar(form, "IDLineaMovimiento", "9610031")
+        Ayudas.Marcar(form, "IDLineaMovimiento", "9610032")
+        Dim asiento As DataTable = Nothing
+        Dim simulacion As Form = Simular(form, "Contabilizar Movimientos", asiento)
+        Assert.AreEqual(4, asiento.Rows.Count)
+        Apunte(asiento, 9610031, "300000073", "D", 60)
+        Apunte(asiento, 9610031, "610000001", "H", 60)
+        Apunte(asiento, 9610032, "610000001", "D", 30)
+        Apunte(asiento, 9610032, "300000073", "H", 30)
+
+        Aceptar(simulacion)
+        Assert.AreEqual(2, Apuntes(9610031, enumDiarioTipoApunte.AjustesStocks))
+        Assert.AreEqual(2, Apuntes(9610032, enumDiarioTipoApunte.ConsumoStocks))
+        Dim movimientos As DataTable = New DataEngine().Filter("tbHistoricoMovimiento", New InListFilterItem("IDLineaMovimiento", New Object() {9610031, 9610032}, FilterType.Numeric))
+        Assert.IsTrue(movimientos.AsEnumerable().All(Function(r) CInt(r("Contabilizado")) = 1))
+
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Marcar(form, "IDLineaMovimiento", "9610031")
+        Ayudas.Marcar(form, "IDLineaMovimiento", "9610032")
+        Dim filas As Integer
+        Assert.IsEmpty(Descontabilizar(form, "Descontabilizar Movimientos", filas))
+        Assert.AreEqual(4, filas)
+        Assert.AreEqual(0, Apuntes(9610031, enumDiarioTipoApunte.AjustesStocks))
+        Assert.AreEqual(0, Apuntes(9610032, enumDiarioTipoApunte.ConsumoStocks))
+    End Sub
+
+    ''' <summary>
     ''' What the posting of stock movements (CICONTAMOVTOS "Contabilizar Movimientos") and of work in
     ''' progress (CICONTAOFCONTROL "Contabilizar") reads: the positive adjustment of 5 at 20 as an
     ''' adjustment (class 0) of 100 with the running stock 4 after it, a purchase receipt's as an input;

@@ -29,3 +29,10 @@ CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAV" AS
       LEFT JOIN "tbMaestroCliente" cl ON cl."IDCliente" = c."IDCliente"
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
       LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";
+
+-- The analytic split of a stock movement's entry when the postings apply analytics (039 CICONTAMOVTOS;
+-- PrcCrearAsientoMovtoStocks.CrearAnaliticaTipoMovimiento): the cost centres of its article.
+CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAnalitico" AS
+    SELECT h."IDLineaMovimiento", aa."IDCentroCoste", aa."Porcentaje"
+      FROM "tbHistoricoMovimiento" h
+      JOIN "tbArticuloAnalitica" aa ON aa."IDArticulo" = h."IDArticulo";

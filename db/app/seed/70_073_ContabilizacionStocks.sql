@@ -50,3 +50,27 @@ VALUES (9610001, 'AV073-1', 'V002V', date_trunc('year', now()) + interval '2 mon
 INSERT INTO tbalbaranventalinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idalmacen, qservida, precio, importe,
                                  importea, importeb, preciocostea, estadostock, estadofactura, contabilizado)
 VALUES (9610011, 9610001, 'ART073', 'Silla', 'A4ALM', 3, 50, 150, 150, 150, 20, 1, 0, 0);
+
+-- The stock movements (CICONTAMOVTOS "Contabilizar Movimientos"): the goods coming in on the stock
+-- account against the variation of stocks (MovtoInput), the goods going out the other way round
+-- (MovtoOutput), as entries of an adjustment (17), a negative adjustment (18), a return to the
+-- supplier (19) or a consumption (20).
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+VALUES (to_char(now(), 'YYYY'), '610000001', 'Variación de existencias de mercaderías', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestrotipoapunte (idtipoapunte, desctipoapunte, sistema)
+VALUES (17, 'Ajuste de stocks', true), (18, 'Ajuste negativo de stocks', true), (19, 'Devolución de compra', true),
+       (20, 'Consumo de stocks', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('STK073', 'MovtoInput', 'CuentaMercancia', '300000001', 'D', ' Mercancía', true),
+    ('STK073', 'MovtoInput', 'CuentaIngresos', '610000001', 'H', ' Variación', true),
+    ('STK073', 'MovtoOutput', 'CuentaMercancia', '300000001', 'H', ' Mercancía', true),
+    ('STK073', 'MovtoOutput', 'CuentaGastos', '610000001', 'D', ' Variación', true)
+ON CONFLICT DO NOTHING;
+
+-- A positive adjustment of 4 chairs at 15 and an output of 2 at 15 in A4ALM, not posted.
+INSERT INTO tbhistoricomovimiento (idlineamovimiento, idmovimiento, idarticulo, idalmacen, fechadocumento, idtipomovimiento,
+                                   cantidad, precioa, preciob, documento, contabilizado)
+VALUES (9610031, 9610030, 'ART073', 'A4ALM', date_trunc('year', now()) + interval '2 months', 7, 4, 15, 15, 'AJ073-1', 0),
+       (9610032, 9610030, 'ART073', 'A4ALM', date_trunc('year', now()) + interval '2 months 1 day', 34, -2, 15, 15, 'SA073-1', 0);
