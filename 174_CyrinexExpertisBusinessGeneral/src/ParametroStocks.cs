@@ -24,10 +24,10 @@ namespace Cyrinex.Expertis.Business.General
             return (T)v;
         }
 
-        /// <summary>Account of the work in progress of manufacturing orders (CCPRODCURS).</summary>
-        public string CContableProductoEnCurso { get { return Valor("CPC", p => p.Texto("CCPRODCURS")); } }
+        /// <summary>Account of the work in progress of manufacturing orders (CCPRODCURS); null when not set.</summary>
+        public string CContableProductoEnCurso { get { return Valor("CPC", p => p.ObtenerPredeterminado("CCPRODCURS") as string); } }
 
-        /// <summary>Income account of finished production (CCINGRESOS).</summary>
-        public string CContableIngresos { get { return Valor("CIN", p => p.Texto("CCINGRESOS")); } }
+        /// <summary>Income account of finished production (CCINGRESOS); null when not set.</summary>
+        public string CContableIngresos { get { return Valor("CIN", p => p.ObtenerPredeterminado("CCINGRESOS") as string); } }
     }
 }

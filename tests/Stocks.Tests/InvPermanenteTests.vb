@@ -254,6 +254,28 @@
     End Sub
 
     ''' <summary>
+    ''' CICONTAOFCONTROL "Contabilizar" on the outsourced operation of OF073-1 (4 good units at 7.5):
+    ''' the work in progress against its variation, both the templates' accounts; Aceptar writes the
+    ''' entry and the operation keeps the 4 units as posted, none left to post.
+    ''' </summary>
+    <Test()> Public Sub CIContaOFControlContabilizaElProductoEnCursoDeLaOperacion()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAOFCONTROL"), CIMnto)
+        Ayudas.Valor(form, "AdvOrden", 9610041)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Ayudas.Marcar(form, "IDOperacion", "OP073")
+        Dim asiento As DataTable = Nothing
+        Dim simulacion As Form = Simular(form, "Contabilizar", asiento)
+        Assert.AreEqual(2, asiento.Rows.Count)
+        Apunte(asiento, 9610051, "330000001", "D", 30)
+        Apunte(asiento, 9610051, "710000001", "H", 30)
+
+        Aceptar(simulacion)
+        Assert.AreEqual(2, Apuntes(9610051, enumDiarioTipoApunte.OFcontrol))
+        Dim operacion As DataRow = New DataEngine().Filter("vNegEnlaceContableOFControl", New NumberFilterItem("IDOrdenRuta", 9610051)).Rows(0)
+        Assert.AreEqual(0.0, CDbl(operacion("QContabilizarNIIF")))
+    End Sub
+
+    ''' <summary>
     ''' What the posting of stock movements (CICONTAMOVTOS "Contabilizar Movimientos") and of work in
     ''' progress (CICONTAOFCONTROL "Contabilizar") reads: the positive adjustment of 5 at 20 as an
     ''' adjustment (class 0) of 100 with the running stock 4 after it, a purchase receipt's as an input;

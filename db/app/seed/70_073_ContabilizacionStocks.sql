@@ -74,3 +74,23 @@ INSERT INTO tbhistoricomovimiento (idlineamovimiento, idmovimiento, idarticulo, 
                                    cantidad, precioa, preciob, documento, contabilizado)
 VALUES (9610031, 9610030, 'ART073', 'A4ALM', date_trunc('year', now()) + interval '2 months', 7, 4, 15, 15, 'AJ073-1', 0),
        (9610032, 9610030, 'ART073', 'A4ALM', date_trunc('year', now()) + interval '2 months 1 day', 34, -2, 15, 15, 'SA073-1', 0);
+
+-- The work in progress (CICONTAOFCONTROL "Contabilizar"): the order's work in progress against its
+-- variation, as entries of work order control (26).
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+SELECT to_char(now(), 'YYYY'), v.c, v.d, true
+  FROM (VALUES ('330000001', 'Productos en curso'), ('710000001', 'Variación de existencias de productos en curso')) v(c, d)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestrotipoapunte (idtipoapunte, desctipoapunte, sistema) VALUES (26, 'Producto en curso', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('STK073', 'OFControl', 'CuentaProductoEnCurso', '330000001', 'D', ' Producto en curso', true),
+    ('STK073', 'OFControl', 'CuentaIngresos', '710000001', 'H', ' Variación', true)
+ON CONFLICT DO NOTHING;
+
+-- An order of 4 chairs whose outsourced operation (7.5 a unit) made 4 good units, not posted.
+INSERT INTO tbordenfabricacion (idorden, norden, idarticulo, idalmacen, qfabricar, estado, fechainicio)
+VALUES (9610041, 'OF073-1', 'ART073', 'A4ALM', 4, 1, date_trunc('year', now()) + interval '2 months');
+INSERT INTO tbordenruta (idordenruta, idorden, secuencia, idoperacion, descoperacion, idcentro, tipooperacion, qfabricar, qbuena,
+                         costeoperacionea)
+VALUES (9610051, 9610041, 10, 'OP073', 'Tapizado', NULL, 1, 4, 4, 7.5);
