@@ -42,9 +42,11 @@ Partial Public Class DiarioContable
                 ' takes today's date. Mes follows from whichever date is used.
                 Dim dFecApunte As Date = IIf(CType(data.FechaAsiento, Date) <> DateTime.MinValue, data.FechaAsiento, Today)
                 Dim ar As ParametroAnalitica = services.GetService(Of ParametroAnalitica)()
+                ' Only the rows with an opening or a closing stock are posted: those with both at 0
+                ' are left out, as the regularisation screen warns.
                 Dim lfil As Filter = New Filter(FilterUnionOperator.Or)
-                lfil.Add(New NumberFilterItem("ExistenciasInicialesA", FilterOperator.Equal, 0))
-                lfil.Add(New NumberFilterItem("ExistenciasFinalesA", FilterOperator.Equal, 0))
+                lfil.Add(New NumberFilterItem("ExistenciasInicialesA", FilterOperator.NotEqual, 0))
+                lfil.Add(New NumberFilterItem("ExistenciasFinalesA", FilterOperator.NotEqual, 0))
                 Dim filtro As String = Nothing
                 filtro = lfil.Compose(New AdoFilterComposer)
                 For Each registroregularizacion As DataRow In data.Regularizacion.Select(filtro)

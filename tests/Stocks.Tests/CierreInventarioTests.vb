@@ -149,6 +149,46 @@
         Assert.AreEqual(New Integer() {10, 9}, (From dr As DataRow In cierres.Rows Select CInt(dr("IDMesCierre"))).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' CINV "Contabilizar Cierre" on October's closing opens the regularisation (REGEX) on it: its
+    ''' calculation carries the chairs' stock account (120 posted in the year, db/app/seed of 073
+    ''' ContabilizacionStocks) to the variation of stocks of the same family, and its "Contabilizar
+    ''' Cierre" writes the regularisation's entry: the opening stock out of the stock account into the
+    ''' variation, the closing stock back.
+    ''' </summary>
+    <Test()> Public Sub ContabilizarCierreRegularizaLasExistenciasContraSuVariacion()
+        Dim cinv As CIMnto = AbrirCierre("2026", 10, New Date(2026, 10, 31))
+        Assert.AreEqual(New String() {"Contabilizar Cierre"}, Ayudas.Accion(cinv, "Contabilizar Cierre", Function(t As String) DialogResult.OK).ToArray())
+        Dim regex As FormBase = ShellSession.Shell.MdiChildren.OfType(Of FormBase)().Last(Function(c) TypeOf c Is Cyrinex.Expertis.Application.ERP.CierreInventario.RegEx)
+        ' Without warehouse valuation every period up to October is listed first, and accepted.
+        Dim textos As List(Of String) = Ayudas.Accion(regex, "Cálculo Regularización", Function(t As String) If(t = "Situación de Cierres de Inventario", DialogResult.Yes, DialogResult.OK))
+        Assert.AreEqual(New String() {"Situación de Cierres de Inventario", "Proceso finalizado."}, textos.ToArray())
+        Dim linea As DataRow = CType(Pantallas.Campo(Of GridEX)(regex, "Grid").DataSource, DataTable).Select("IDCCOrigen = '300000073'")(0)
+        Assert.AreEqual("610000073", CStr(linea("IDCCDestino")))
+        Assert.AreEqual(120.0, CDbl(linea("ExistenciasInicialesA")))
+        Assert.AreEqual(120.0, CDbl(linea("ExistenciasFinalesA")))
+
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEjercicio", "2026"))
+        f.Add(New NumberFilterItem("IDTipoApunte", 21))
+        Dim diario As New Cyrinex.Expertis.Business.Financiero.DiarioContable
+        Try
+            Assert.AreEqual(New String() {"Proceso finalizado."}, Ayudas.Accion(regex, "Contabilizar Cierre", Function(t As String) DialogResult.OK).ToArray())
+            Dim asiento As DataTable = diario.Filter(f)
+            Assert.AreEqual(4, asiento.Rows.Count)
+            Assert.AreEqual(1, asiento.AsEnumerable().Select(Function(r) CInt(r("NAsiento"))).Distinct().Count())
+            For Each cuenta As String In New String() {"300000073", "610000073"}
+                Dim c As String = cuenta
+                Assert.AreEqual(120.0, asiento.AsEnumerable().Where(Function(r) CStr(r("IDCContable")) = c).Sum(Function(r) CDbl(r("ImpDebeA"))), 0.001, cuenta)
+                Assert.AreEqual(120.0, asiento.AsEnumerable().Where(Function(r) CStr(r("IDCContable")) = c).Sum(Function(r) CDbl(r("ImpHaberA"))), 0.001, cuenta)
+            Next
+            Dim salida As DataRow = asiento.Select("IDCContable = '610000073' AND DH = 'D'")(0)
+            Assert.AreEqual(120.0, CDbl(salida("ImpApunteA")))
+        Finally
+            diario.Delete(diario.Filter(f))
+        End Try
+    End Sub
+
     <Test()> Public Sub ElDetalleDeStockAFechaMuestraLosMovimientosDelPeriodo()
         Dim form As CIMnto = AbrirCierre("2026", 10, New Date(2026, 10, 31))
         form.Grid.Row = Ayudas.Fila(form.Grid, "IDArticulo", "A4-MESA")

@@ -55,12 +55,15 @@ SELECT c."IDEjercicio", c."IDMesCierre", m."DescMesCierre", m."FechaDesde", m."F
 FROM "tbCierreInventario" c
 LEFT JOIN "tbMaestroCierre" m ON m."IDEjercicio" = c."IDEjercicio" AND m."IDMesCierre" = c."IDMesCierre";
 
--- The closings the stock regularisation (RegEx) offers, with their state as 0/1.
+-- The closings the stock regularisation (RegEx) offers, with their state as 0/1 and the last month
+-- closed of their fiscal year (the periods up to it are not regularised without warehouse valuation).
 CREATE OR REPLACE VIEW "vNegCierreInventario" AS
 SELECT c."IDEjercicio", c."IDMesCierre", m."DescMesCierre", m."FechaHasta", c."FechaCierre",
-       CASE WHEN c."Cerrado" THEN 1 ELSE 0 END AS "Cerrado", CASE WHEN c."Contabilizado" THEN 1 ELSE 0 END AS "Contabilizado"
+       CASE WHEN c."Cerrado" THEN 1 ELSE 0 END AS "Cerrado", CASE WHEN c."Contabilizado" THEN 1 ELSE 0 END AS "Contabilizado",
+       e."UltimoMesCerrado"
 FROM "tbCierreInventario" c
-LEFT JOIN "tbMaestroCierre" m ON m."IDEjercicio" = c."IDEjercicio" AND m."IDMesCierre" = c."IDMesCierre";
+LEFT JOIN "tbMaestroCierre" m ON m."IDEjercicio" = c."IDEjercicio" AND m."IDMesCierre" = c."IDMesCierre"
+LEFT JOIN "tbMaestroEjercicio" e ON e."IDEjercicio" = c."IDEjercicio";
 
 -- The closing's stock value by stock account (the family's CCStocks), which the regularisation posts.
 CREATE OR REPLACE VIEW "vFrmCIRegularizacionExistencias" AS

@@ -36,3 +36,20 @@ CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAnalitico" AS
     SELECT h."IDLineaMovimiento", aa."IDCentroCoste", aa."Porcentaje"
       FROM "tbHistoricoMovimiento" h
       JOIN "tbArticuloAnalitica" aa ON aa."IDArticulo" = h."IDArticulo";
+
+-- The regularisation of stocks with analytics assigned by account and article and the warehouse
+-- valued (014 REGEX; RegularizacionExistencias.CalcularAnaliticaArticulo): the value of each article
+-- in each warehouse at the inventory closing, by the stock account of its family, and the cost
+-- centres of each article with the management centre of the warehouse.
+CREATE OR REPLACE VIEW "vFrmCIRegularizacionExistenciasArticuloAlmacen" AS
+    SELECT d."IDEjercicio", d."IDMesCierre", f."CCStocks", d."IDArticulo", d."IDAlmacen",
+           d."ValorA" AS "ImporteA", d."ValorA" AS "ImporteB"
+      FROM "tbCierreInventarioDetalle" d
+      JOIN "tbMaestroArticulo" a ON a."IDArticulo" = d."IDArticulo"
+      JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";
+
+CREATE OR REPLACE VIEW "vNegAnaliticaArticuloRegEx" AS
+    SELECT aw."IDArticulo", aw."IDAlmacen", aa."IDCentroCoste", al."IDCentroGestion", aa."Porcentaje"
+      FROM "tbArticuloAlmacen" aw
+      JOIN "tbArticuloAnalitica" aa ON aa."IDArticulo" = aw."IDArticulo"
+      JOIN "tbMaestroAlmacen" al ON al."IDAlmacen" = aw."IDAlmacen";

@@ -94,3 +94,18 @@ VALUES (9610041, 'OF073-1', 'ART073', 'A4ALM', 4, 1, date_trunc('year', now()) +
 INSERT INTO tbordenruta (idordenruta, idorden, secuencia, idoperacion, descoperacion, idcentro, tipooperacion, qfabricar, qbuena,
                          costeoperacionea)
 VALUES (9610051, 9610041, 10, 'OP073', 'Tapizado', NULL, 1, 4, 4, 7.5);
+
+-- The regularisation of stocks of an inventory closing (014 CINV "Contabilizar Cierre", REGEX): its
+-- entry type (21, which the screen sets) and the variation account of the chairs; the chairs bought
+-- before (10 at 12), posted on their stock account, are the stock it carries to the variation.
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+VALUES (to_char(now(), 'YYYY'), '610000073', 'Variación de existencias de sillas', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestrotipoapunte (idtipoapunte, desctipoapunte, sistema) VALUES (21, 'Regularización de existencias', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbdiariocontable (idapunte, idejercicio, nasiento, fechaapunte, mes, idtipoapunte, idccontable, descapunte, dh,
+                              impapuntea, impapunteb, impdebea, imphabera, impdebeb, imphaberb)
+VALUES (9610101, to_char(now(), 'YYYY'), 96101, date_trunc('year', now()) + interval '1 month', 2, 16, '300000073', 'Albarán AC073-0', 'D',
+        120, 120, 120, 0, 120, 0),
+       (9610102, to_char(now(), 'YYYY'), 96101, date_trunc('year', now()) + interval '1 month', 2, 16, '400900001', 'Albarán AC073-0', 'H',
+        -120, -120, 0, 120, 0, 120);
