@@ -114,6 +114,9 @@ Partial Public Class MntoPedidoVenta
                             For Each ROw As DataRow In mdtLineasCopiadas.Rows
                                 lstID.Add(ROw("IDLineaPedido"))
                             Next
+                            ' The lines are written into the order the database holds, so the
+                            ' new order is saved first, as the toolbar's Ok saves it.
+                            UpdateChanges()
                             ' Passes the IDLineaPedido values of the copied rows, the current
                             ' order, and the current line count.
                             Dim objDtCopiaLineas As New Business.Negocio.ProcesoCopiaLineas.dataCopiaLineas(lstID, CStr(Me.CurrentRow("IDPedido")), grid.RowCount, grid.EntityName)

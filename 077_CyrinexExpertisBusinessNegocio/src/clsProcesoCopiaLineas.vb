@@ -317,6 +317,9 @@ End Sub
 		up.Add(dtDestino)
 		up.Add(dtLineasDestino)
 		bo.Update(up)
+		' The order's header takes only its own table out of the package; the new lines left in it
+		' are saved by their own business object.
+		Call New PedidoVentaLinea().Update(up)
 	End If
 
 End Sub
