@@ -76,6 +76,18 @@
         CollectionAssert.Contains(Consultar("ESTCLTEFV", "IDCliente"), "V032CLI")
     End Sub
 
+    ' A line of 10 chairs (200) that went out in two lots, 6 and 4, shows each lot with its share of the
+    ' line's amount, and the screen's totals count the line once: 10 chairs, 200 (issue 68).
+    <Test()> Public Sub LosAlbaranesPorLoteRepartenElImporteDeLaLineaEntreSusLotes()
+        Dim form As CIMnto = AbrirConsulta("ESTAVDETLOT")
+        Pantallas.Campo(Of AdvSearch)(form, "fwiCliente").Text = "V142CLI"
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(120, CDbl(form.Grid.GetRow(Fila(form.Grid, "Lote", "L142-A")).Cells("ImporteTotal").Value), 0.0001)
+        Assert.AreEqual(80, CDbl(form.Grid.GetRow(Fila(form.Grid, "Lote", "L142-B")).Cells("ImporteTotal").Value), 0.0001)
+        Assert.AreEqual(200, CDbl(Pantallas.Campo(Of NumericTextBox)(form, "FwiTotalImporte").Value), 0.0001)
+        Assert.AreEqual(10, CDbl(Pantallas.Campo(Of NumericTextBox)(form, "FwiTotalCantidad").Value), 0.0001)
+    End Sub
+
     <Test()> Public Sub EstadisticaAVAnosSumaLoEntregadoPorMesDelCliente()
         Dim form As CIMnto = AbrirConsulta("ESTAVANOS")
         Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboTipo").Value = "Cliente"

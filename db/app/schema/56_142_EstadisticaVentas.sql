@@ -81,7 +81,8 @@ CREATE OR REPLACE VIEW "vCtlCIFVUnidad" AS
 -- The delivery note lines in currency A (B), with the note's type (invoiceable or not), the
 -- article's classification, the line's discounts, the note's discount amount (ImpDtoA, under that
 -- name in currency B too, as the amounts), the order, project and work they are for and their lot;
--- by lot (Lote): one row for each lot of the line, with its location and quantity.
+-- by lot (Lote): one row for each lot of the line, with its location and quantity, the line's amounts
+-- shared by the lots' quantities.
 
 CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaA" AS
     SELECT l."IDLineaAlbaran", l."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCliente", cl."DescCliente",
@@ -100,8 +101,11 @@ CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaA" AS
 CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaLoteA" AS
     SELECT d."IDLineaAlbaran", d."IDAlbaran", d."NAlbaran", d."FechaAlbaran", d."IDCliente", d."DescCliente", d."IDClienteGrupo",
            d."EmpresaGrupo", d."IDTipoAlbaran", d."Facturable", d."IDArticulo", d."DescArticulo", d."IDTipo", d."IDFamilia",
-           d."QServida", d."Precio", d."Dto1", d."Dto2", d."Dto3", d."Importe", d."ImpDtoA", d."ImporteTotal", d."IDPedido",
-           d."IDObra", d."NObra", d."IDTrabajo", d."CodTrabajo",
+           d."QServida", d."Precio", d."Dto1", d."Dto2", d."Dto3",
+           CASE WHEN lo."IDLineaLote" IS NULL OR coalesce(d."QServida", 0) = 0 THEN d."Importe" ELSE d."Importe" * lo."Cantidad" / d."QServida" END AS "Importe",
+           d."ImpDtoA",
+           CASE WHEN lo."IDLineaLote" IS NULL OR coalesce(d."QServida", 0) = 0 THEN d."ImporteTotal" ELSE d."ImporteTotal" * lo."Cantidad" / d."QServida" END AS "ImporteTotal",
+           d."IDPedido", d."IDObra", d."NObra", d."IDTrabajo", d."CodTrabajo",
            coalesce(lo."Lote", d."Lote") AS "Lote", lo."Ubicacion" AS "LoteUbicacion", lo."Cantidad" AS "QLote"
       FROM "VFrmEstadisticaAVDetalladaA" d
       LEFT JOIN "tbAlbaranVentaLote" lo ON lo."IDLineaAlbaran" = d."IDLineaAlbaran";
@@ -123,8 +127,11 @@ CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaB" AS
 CREATE OR REPLACE VIEW "VFrmEstadisticaAVDetalladaLoteB" AS
     SELECT d."IDLineaAlbaran", d."IDAlbaran", d."NAlbaran", d."FechaAlbaran", d."IDCliente", d."DescCliente", d."IDClienteGrupo",
            d."EmpresaGrupo", d."IDTipoAlbaran", d."Facturable", d."IDArticulo", d."DescArticulo", d."IDTipo", d."IDFamilia",
-           d."QServida", d."Precio", d."Dto1", d."Dto2", d."Dto3", d."Importe", d."ImpDtoA", d."ImporteTotal", d."IDPedido",
-           d."IDObra", d."NObra", d."IDTrabajo", d."CodTrabajo",
+           d."QServida", d."Precio", d."Dto1", d."Dto2", d."Dto3",
+           CASE WHEN lo."IDLineaLote" IS NULL OR coalesce(d."QServida", 0) = 0 THEN d."Importe" ELSE d."Importe" * lo."Cantidad" / d."QServida" END AS "Importe",
+           d."ImpDtoA",
+           CASE WHEN lo."IDLineaLote" IS NULL OR coalesce(d."QServida", 0) = 0 THEN d."ImporteTotal" ELSE d."ImporteTotal" * lo."Cantidad" / d."QServida" END AS "ImporteTotal",
+           d."IDPedido", d."IDObra", d."NObra", d."IDTrabajo", d."CodTrabajo",
            coalesce(lo."Lote", d."Lote") AS "Lote", lo."Ubicacion" AS "LoteUbicacion", lo."Cantidad" AS "QLote"
       FROM "VFrmEstadisticaAVDetalladaB" d
       LEFT JOIN "tbAlbaranVentaLote" lo ON lo."IDLineaAlbaran" = d."IDLineaAlbaran";
