@@ -201,7 +201,7 @@ Partial Public Class MntoOfertaCompra
                 .Item("IDArticulo") = CurrentRow("IDArticulo")
                 .Item("QOferta") = txtQOferta.Value
                 '## CAMBIO EN LAS CONDICIONES ECONOMICAS
-                If blnConfirmadoChanged And GridOfertas.Value("confirmado") = False Then
+                If blnConfirmadoChanged AndAlso GridOfertas.Value("confirmado") = False Then
                     If ExpertisApp.GenerateMessage("¿Desea confirmar las condiciones económicas indicadas en la cabecera de la oferta?. Si responde NO, se mantendrán las del proveedor.", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         .Item("IDFormaPago") = AdvIDFormaPago.Text
                         .Item("IDCondicionPago") = AdvIDCondicionPago.Text

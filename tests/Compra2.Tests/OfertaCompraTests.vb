@@ -79,6 +79,20 @@
         End Try
     End Sub
 
+    ' A supplier typed on the offer's new line is looked up in its search (vProveedorMoneda), which gives
+    ' the line its name (issue 68).
+    <Test()> Public Sub ElProveedorEscritoEnUnaLineaNuevaLeDaSuNombre()
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MNTOOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"O211-0002"}))
+            Dim grid As Cyrinex.Expertis.Engine.UI.Grid = Control(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridOfertas")
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(grid, -1, "IDProveedor", "O211PROV"))
+            Assert.AreEqual("Ferretería Central", CStr(grid.GetValue("DescProveedor")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     <Test()> Public Sub ConsOfertasCompraMuestraLasLineasDeLasOfertas()
         Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CONSOFCOMP"), Cyrinex.Expertis.Engine.UI.CIMnto)
         Try
