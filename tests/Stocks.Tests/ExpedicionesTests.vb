@@ -73,6 +73,22 @@
         Assert.AreEqual(0, form.Grid.CheckedRecordsCount)
     End Sub
 
+    ' A line's delivery address (its IDDireccionEnvio cell) opens the address's dialog: its data, not the
+    ' customer's default, and its warehouse, the customer's deposit (issue 68).
+    <Test()> Public Sub LaDireccionDeEnvioMuestraSuAlmacenDeDeposito()
+        Dim form As CIMnto = Expediciones("EXPEDICIONES")
+        form.Grid.Row = Ayudas.Fila(form.Grid, "IDLineaPedido", "991564")
+        Dim datos As New List(Of String)
+        Pantallas.Responder(Sub() form.GetType().GetMethod("AbrirFormDireccionEnvio", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing),
+                            Function(f As Form, texto As String)
+                                For Each nombre As String In {"fwiDireccion", "fwiIDAlmacen", "lblInfo", "lblInfoAlmacen"}
+                                    datos.Add(Pantallas.Control(Of System.Windows.Forms.Control)(f, nombre).Text)
+                                Next
+                                Return DialogResult.Cancel
+                            End Function)
+        CollectionAssert.AreEqual({"Polígono 3", "E156DEP", "La dirección de envío actual no es la predeterminada.", "El almacén es de depósito."}, datos)
+    End Sub
+
     <Test()> Public Sub ExpedicionesSinLineasMarcadasNoCreaAlbaran()
         Dim form As CIMnto = Expediciones("EXPEDICIONES")
         Dim comando As Janus.Windows.UI.CommandBars.UICommand = form.ExecuteActions.Commands("E156V")
