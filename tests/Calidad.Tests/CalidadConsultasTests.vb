@@ -75,6 +75,34 @@ Partial Public Class CalidadPantallasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The detail of the rating, over this year's notes: the late note, its line's article and the
+    ''' criterion it was rated by with its demerit (5), which is not the parameter's (1), so the note is
+    ''' red (issue 68).
+    ''' </summary>
+    <Test()> Public Sub ProveedorValoracionDetallaLosDemeritosDeLosAlbaranes()
+        Dim form As CIMntoBase = DirectCast(Abrir("PROVVALORACION"), CIMntoBase)
+        Try
+            Control(Of AdvSearch)(form, "AdvProveedor").Value = "CALPROV"
+            form.Execute()
+            Dim tab As Cyrinex.Expertis.Engine.UI.Tab = Control(Of Cyrinex.Expertis.Engine.UI.Tab)(form, "TbcConsulta")
+            tab.SelectedTab = tab.TabPages("Detalle")
+            Control(Of CalendarBox)(form, "ClbFechaDesde").Value = New Date(2026, 1, 1)
+            Control(Of CalendarBox)(form, "ClbFechaHasta").Value = New Date(2026, 12, 31)
+            form.Execute()
+            Application.DoEvents()
+            Dim arbol As TreeView = Control(Of TreeView)(form, "TvDetalles")
+            Assert.AreEqual(1, arbol.Nodes.Count, String.Join(" / ", Dialogos))
+            StringAssert.StartsWith("Albarán: AC011-1", arbol.Nodes(0).Text)
+            Assert.AreEqual(System.Drawing.Color.Red, arbol.Nodes(0).ForeColor)
+            Assert.AreEqual("Artículo: CAL-VALV , Válvula de bola", arbol.Nodes(0).Nodes(0).Text)
+            StringAssert.StartsWith("Puntuación: 5", arbol.Nodes(0).Nodes(0).Nodes(0).Text)
+            StringAssert.EndsWith("Plazo de entrega", arbol.Nodes(0).Nodes(0).Nodes(0).Text)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
 End Class
 
 ' The supplier incident's lists.
