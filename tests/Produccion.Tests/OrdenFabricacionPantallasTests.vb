@@ -60,6 +60,34 @@
         End Try
     End Sub
 
+    ' A new order of the stool by its route R1 takes on saving the route's assembly step at P045C; the
+    ' centre typed on that operation is looked up among the step's centre and its alternatives
+    ' (vCentroRutayRutaAlternativo): the alternative bench, critical, makes the operation critical
+    ' (db/app/seed/70_045_CentroRutaAlternativo.sql) (issue 68).
+    <Test()> Public Sub ElCentroAlternativoDeLaRutaHaceCriticaLaOperacion()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MORDFABR"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.GetType().GetMethod("AddNewRecord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(form, Nothing))
+            form.CurrentRow("IDArticulo") = "C045-TABURETE"
+            form.CurrentRow("IDEstructura") = "E1"
+            form.CurrentRow("IDRuta") = "R1"
+            form.CurrentRow("IDAlmacen") = "A4ALM"
+            form.CurrentRow("QFabricar") = 4
+            form.CurrentRow("FechaInicio") = New Date(2026, 2, 4)
+            form.CurrentRow("FechaFin") = New Date(2026, 2, 5)
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+            Dim ops As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "grxOperaciones")
+            CollectionAssert.AreEqual({"P045C"}, Pantallas.Columna(ops, "IDCentro"))
+            Assert.IsFalse(CBool(ops.GetValue("Critica")))
+
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(ops, 0, "IDCentro", "C045ALT"))
+            Assert.AreEqual("C045ALT", ops.GetValue("IDCentro"))
+            Assert.IsTrue(CBool(ops.GetValue("Critica")))
+        Finally
+            Pantallas.Responder(Sub() ShellSession.CloseForms(), System.Windows.Forms.DialogResult.No)
+        End Try
+    End Sub
+
     <Test()> Public Sub ElCentroElegidoEnLaBusquedaDeCentrosPasaALaOperacion()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
