@@ -48,6 +48,24 @@
         End Try
     End Sub
 
+    ' The supplier's contract typed on a line of P046-0002 (db/app/seed/70_046_PedidoCompraBusquedas.sql)
+    ' is found among the contracts of the supplier and article in force on the order's date with enough
+    ' left (vFrmPedidoCompraContratosArticulo), and the line takes its contract line, unit and price
+    ' (issue 68).
+    <Test()> Public Sub ElContratoDeLaLineaLeDaSuPrecio()
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPEDC"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9650461}))
+            Dim grid As Cyrinex.Expertis.Engine.UI.Grid = Lineas(form)
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(grid, 0, "IDContrato", "CT135-1"))
+            Assert.AreEqual(1350001, CInt(grid.GetValue("IDLineaContrato")))
+            Assert.AreEqual(0.05, CDbl(grid.GetValue("Precio")), 0.00001)
+            Assert.AreEqual("UD", grid.GetValue("IDUdMedida"))
+        Finally
+            Pantallas.Responder(Sub() ShellSession.CloseForms(), System.Windows.Forms.DialogResult.No)
+        End Try
+    End Sub
+
     <Test()> Public Sub UnPedidoNuevoTomaSuNumeroDelContadorYSusLineasSuImporte()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPEDC"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Try

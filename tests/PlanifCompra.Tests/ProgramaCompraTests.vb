@@ -43,6 +43,23 @@
         End Try
     End Sub
 
+    ' The work order typed on a line of PG046-1 (db/app/seed/70_046_PedidoCompraBusquedas.sql) is found
+    ' among the operations of the orders of the line's article (vFrmSearchArticuloOrdenRuta), and the
+    ' line takes the order, its operation and sequence (issue 68).
+    <Test()> Public Sub LaOrdenDeFabricacionDeLaLineaLeDaSuOperacion()
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MNTPROGCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PG046-1"}))
+            Dim grid As Janus.Windows.GridEX.GridEX = Control(Of Janus.Windows.GridEX.GridEX)(form, "jngLineaPrograma")
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(grid, 0, "NOrden", "OF045-0001"))
+            Assert.AreEqual(990450, CInt(grid.GetValue("IDOrden")))
+            Assert.AreEqual(990452, CInt(grid.GetValue("IDOrdenRuta")))
+            Assert.AreEqual(10, CInt(grid.GetValue("Secuencia")))
+        Finally
+            Pantallas.Responder(Sub() ShellSession.CloseForms(), System.Windows.Forms.DialogResult.No)
+        End Try
+    End Sub
+
     <Test()> Public Sub CIConfProgramaCompraPideLaLineaMarcadaAlProveedorDelPrograma()
         Dim prg As String = Programas.Nuevo("P194PROV")
         Dim idLinea As Integer = Programas.Linea(prg, "P194-ART", 30, 2.5, 10)
