@@ -88,6 +88,43 @@
         End Try
     End Sub
 
+    ' Saving OF081-0001 from its screen writes it to the capture files of its polishing bench's capture
+    ' type (081 TipoCaptura.CapturaDeDatos over vNegDatosOperacionesCapturaDatos): the order's header to
+    ' the first file, its operation (sequence, bench, operation) to the second
+    ' (db/app/seed/70_081_CapturaDatos.sql) (issue 68).
+    <Test()> Public Sub GuardarLaOrdenLaEscribeEnLosFicherosDeCapturaDeSuCentro()
+        Dim tipo As New TipoCaptura
+        Dim ficheros() As String = {IO.Path.GetTempFileName(), IO.Path.GetTempFileName()}
+        Try
+            Dim dt As DataTable = tipo.SelOnPrimaryKey("CAP081")
+            dt.Rows(0)("Fichero1") = ficheros(0)
+            dt.Rows(0)("Fichero2") = ficheros(1)
+            tipo.Update(dt)
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MORDFABR"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9650811}))
+            form.CurrentRow("Texto") = "Pulir antes del barniz"
+            Pantallas.SinMensajes(Sub() form.UpdateData())
+
+            Dim cabecera As String = IO.File.ReadAllText(ficheros(0))
+            Dim detalle As String = IO.File.ReadAllText(ficheros(1))
+            StringAssert.StartsWith("C045TABURETETaburete de roble", cabecera)
+            StringAssert.Contains("081-00010000", cabecera)
+            StringAssert.StartsWith("C045TABURETE", detalle)
+            StringAssert.Contains("000010", detalle)
+            StringAssert.Contains("Banco de pulido", detalle)
+            StringAssert.Contains("Pulido", detalle)
+        Finally
+            ShellSession.CloseForms()
+            Dim dt As DataTable = tipo.SelOnPrimaryKey("CAP081")
+            dt.Rows(0)("Fichero1") = DBNull.Value
+            dt.Rows(0)("Fichero2") = DBNull.Value
+            tipo.Update(dt)
+            For Each f As String In ficheros
+                IO.File.Delete(f)
+            Next
+        End Try
+    End Sub
+
     <Test()> Public Sub ElCentroElegidoEnLaBusquedaDeCentrosPasaALaOperacion()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Orden()
