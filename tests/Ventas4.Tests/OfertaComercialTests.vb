@@ -35,6 +35,19 @@
         Next
     End Sub
 
+    ' 196 Comercial: the quote OF-V196-1, made into the project OB196-1, shows it on its follow-up's
+    ' Proyectos tab (OfertaComercialCabecera.SeguimientoProyectos, vNegOfertaComercialSeguimientoProyectos)
+    ' (db/app/seed/70_196_SeguimientoProyectos.sql) (issue 68).
+    <Test()> Public Sub ElSeguimientoDeProyectosMuestraElProyectoDeLaOferta()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("OFERCON"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9651961}))
+        Dim pestanas As Cyrinex.Expertis.Engine.UI.Tab = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Tab)(form, "tabSeguimiento")
+        pestanas.SelectedTab = pestanas.TabPages("SeguimientoProyectos")
+        Pantallas.SinMensajes(Sub() GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pestanas, New Object() {EventArgs.Empty}))
+        Dim arbol As TreeView = Pantallas.Campo(Of TreeView)(form, "TreeProyectos")
+        CollectionAssert.AreEqual({"PROYECTO. Nº OB196-1 del 20/06/2026"}, arbol.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+    End Sub
+
     <Test()> Public Sub LaOfertaSeLanzaComoPedidoDeVentaDelCliente()
         Dim ofertas() As DataOfertaComercial = {New DataOfertaComercial(CObj(IDOferta), "PC-77", New Date(2026, 7, 1))}
         Dim log As Cyrinex.Expertis.Business.General.LogProcess = CType(New DataEngine().RunProcess(GetType(PrcCrearPedidoVentaOfertaComercial), New DataPrcCrearPedidoOfertaComercial(ofertas, Nothing, False)), Cyrinex.Expertis.Business.General.LogProcess)
