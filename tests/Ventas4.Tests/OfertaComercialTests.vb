@@ -48,6 +48,23 @@
         CollectionAssert.AreEqual({"PROYECTO. Nº OB196-1 del 20/06/2026"}, arbol.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
     End Sub
 
+    ' The quote OF-V200-2, of company E200EMP and of no customer, launches its sales order for the
+    ' customer the company already is (LanzarPedidoInfo, vNegClienteEmpresa): the launch's dialog shows
+    ' it (db/app/seed/70_200_ClienteEmpresa.sql) (issue 68).
+    <Test()> Public Sub ElPedidoDeUnaOfertaDeEmpresaSeLanzaParaSuCliente()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("OFERCON"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9652001}))
+        Dim cliente As New List(Of String)
+        Dim textos As List(Of String) = Pantallas.Accion(form, "Lanzar Pedido Venta",
+            Function(f As Form, texto As String)
+                If f.GetType().Name <> "LanzarPedidoVenta" Then Return DialogResult.OK
+                cliente.Add(Pantallas.Campo(Of System.Windows.Forms.Control)(f, "txtCliente").Text)
+                cliente.Add(Pantallas.Campo(Of System.Windows.Forms.Control)(f, "ulDescCliente").Text)
+                Return DialogResult.Cancel
+            End Function)
+        CollectionAssert.AreEqual({"E200CLI", "Construcciones Vega"}, cliente, String.Join(" | ", textos))
+    End Sub
+
     <Test()> Public Sub LaOfertaSeLanzaComoPedidoDeVentaDelCliente()
         Dim ofertas() As DataOfertaComercial = {New DataOfertaComercial(CObj(IDOferta), "PC-77", New Date(2026, 7, 1))}
         Dim log As Cyrinex.Expertis.Business.General.LogProcess = CType(New DataEngine().RunProcess(GetType(PrcCrearPedidoVentaOfertaComercial), New DataPrcCrearPedidoOfertaComercial(ofertas, Nothing, False)), Cyrinex.Expertis.Business.General.LogProcess)
