@@ -38,7 +38,7 @@ CREATE TABLE IF NOT EXISTS "tbPlanifParamFabricacion" (
     "UsuarioAudi" varchar(50)
 );
 
-CREATE TABLE IF NOT EXISTS "tbPlanifParamCompras" (
+CREATE TABLE IF NOT EXISTS "tbPlanifParamCompra" (
     "IDUsuario" uuid NOT NULL PRIMARY KEY,
     "IncluirPrevisionesVenta" integer DEFAULT 0,
     "IncluirOrdenesCompra" integer DEFAULT 0,

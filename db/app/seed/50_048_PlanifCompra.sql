@@ -18,7 +18,7 @@ INSERT INTO tbplanifnecesidadescompraagrup (idusuario, idgrupo, idarticulo, fech
 VALUES ('c0000000-0000-0000-0000-000000000001', 990481, 'P048-ART', '2027-03-06', '2027-03-01', 40, 40, 0, 0, 0, 40, 40);
 -- The administrator's purchase planning parameters that plan was made with: sales orders and the
 -- purchase orders in progress.
-INSERT INTO tbplanifparamcompras (idusuario, incluirpedidosventa, incluirordenescompra, diasagrupacion, pec, considerarlote, stockseguridad)
+INSERT INTO tbplanifparamcompra (idusuario, incluirpedidosventa, incluirordenescompra, diasagrupacion, pec, considerarlote, stockseguridad)
 VALUES ('c0000000-0000-0000-0000-000000000001', 1, 1, 0, 0, 0, 0) ON CONFLICT DO NOTHING;
 -- ... and that plan's work store for the article: 40 gross and net, nothing in stock or in progress.
 INSERT INTO tbplanifalmacentrabajocompras (idusuario, idarticulo, idproveedor, idudcompra, stock, neto, bruto, encurso, lote, plazo,

@@ -2,7 +2,7 @@
 -- stores, need records, needs one by one and grouped), named as their classes. Their tables are in
 -- db/app/schema/50_079_Planificacion.sql.
 SELECT standin.seed_entity('ParamPlanifFabricacion', 'tbPlanifParamFabricacion', 'Cyrinex.Expertis.Business.Planificacion.ParamPlanifFabricacion', 'Expertis.Business.Planificacion', NULL, '{IDUsuario}', '{DiasAgrupacion,FechaHasta}');
-SELECT standin.seed_entity('ParamPlanifCompras', 'tbPlanifParamCompras', 'Cyrinex.Expertis.Business.Planificacion.ParamPlanifCompras', 'Expertis.Business.Planificacion', NULL, '{IDUsuario}', '{DiasAgrupacion,FechaHasta}');
+SELECT standin.seed_entity('ParamPlanifCompras', 'tbPlanifParamCompra', 'Cyrinex.Expertis.Business.Planificacion.ParamPlanifCompras', 'Expertis.Business.Planificacion', NULL, '{IDUsuario}', '{DiasAgrupacion,FechaHasta}');
 SELECT standin.seed_entity('PlanificacionFabricacion', 'tbPlanifPlanFabricacion', 'Cyrinex.Expertis.Business.Planificacion.PlanificacionFabricacion', 'Expertis.Business.Planificacion', NULL, '{IDLineaPlan}', '{IDOrigen,IDArticulo,Cantidad,Fecha,IDUsuario}');
 SELECT standin.seed_entity('PlanificacionCompras', 'tbPlanifPlanCompras', 'Cyrinex.Expertis.Business.Planificacion.PlanificacionCompras', 'Expertis.Business.Planificacion', NULL, '{IDLineaPlan}', '{IDOrigen,IDArticulo,Cantidad,Fecha,IDUsuario}');
 SELECT standin.seed_entity('AlmacenTrabajoFabricacion', 'tbPlanifAlmacenTrabajoFabricacion', 'Cyrinex.Expertis.Business.Planificacion.AlmacenTrabajoFabricacion', 'Expertis.Business.Planificacion', NULL, '{IDUsuario,IDArticulo}', '{Stock,NivelMaximo}');
