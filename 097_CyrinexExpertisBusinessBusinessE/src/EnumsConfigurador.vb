@@ -38,9 +38,9 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         TIEMPO
     End Enum
 
-    ''' <summary>How a configurable article's characteristic takes its values: from a list (qualitative, discrete) or in a range.</summary>
+    ''' <summary>How a configurable article's characteristic takes its values (its TipoValor): from a list (discrete) or in a range (continuous, which the evaluator's price calls qualitative and prices by its ranges).</summary>
     Public Enum Cfg_TipoValorCaracteristica
-        Cualitativa = 0
+        Cualitativa = 1
         Discreta = 0
         Continua = 1
     End Enum

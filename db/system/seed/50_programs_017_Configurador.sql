@@ -13,6 +13,12 @@ SELECT standin.seed_entity('cfgEvaluadorCabecera', 'tbcfgEvaluadorCabecera', 'Cy
 SELECT standin.seed_entity('CfgEvaluadorCaracteristica', 'tbCfgEvaluadorCaracteristica', 'Cyrinex.Expertis.Business.Configurador.CfgEvaluadorCaracteristica', 'Expertis.Business.Configurador', NULL, '{IDEvaluadorCaracteristica}', '{IDCaracteristica}');
 SELECT standin.seed_entity('CfgEvaluadorCondicion', 'tbCfgEvaluadorCondicion', 'Cyrinex.Expertis.Business.Configurador.CfgEvaluadorCondicion', 'Expertis.Business.Configurador', NULL, '{IDEvaluadorCondicion}', '{Valor}');
 SELECT standin.seed_entity('CfgEvaluadorAccion', 'tbCfgEvaluadorAccion', 'Cyrinex.Expertis.Business.Configurador.CfgEvaluadorAccion', 'Expertis.Business.Configurador', NULL, '{IDEvaluadorAccion}', '{Valor}');
+-- An item's configured characteristics (read by ANRTICULOCONFIG's "Importacion"), the prices of its
+-- characteristics' ranges and values (the evaluator's price) and the lines of the formulas' tables.
+SELECT standin.seed_entity('CfgArticuloCaractConfg', 'tbCfgArticuloCaractConfg', 'Cyrinex.Expertis.Business.Configurador.CfgArticuloCaractConfg', 'Expertis.Business.Configurador', NULL, '{IDArticulo,IDCaracteristica}', '{ValorPredeterminado}');
+SELECT standin.seed_entity('CfgArticuloCaractContinua', 'tbCfgArticuloCaractContinua', 'Cyrinex.Expertis.Business.Configurador.CfgArticuloCaractContinua', 'Expertis.Business.Configurador', NULL, '{IDArtCrtContinua}', '{IDArticulo,IDCaracteristica}');
+SELECT standin.seed_entity('CfgArticuloCaractDiscreta', 'tbCfgArticuloCaractDiscreta', 'Cyrinex.Expertis.Business.Configurador.CfgArticuloCaractDiscreta', 'Expertis.Business.Configurador', 'DescValor', '{IDArticulo,IDCaracteristica,IDValor}', '{DescValor}');
+SELECT standin.seed_entity('CfgTablaLinea', 'tbCfgTablaLinea', 'Cyrinex.Expertis.Business.Configurador.CfgTablaLinea', 'Expertis.Business.Configurador', NULL, '{IDTablaLinea}', '{IDTabla,IDCaracteristica,Valor}');
 
 SELECT standin.seed_program('Producción', 'Configurador', 'FORMULAS', 'Fórmulas', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoFormula');
 SELECT standin.seed_program('Producción', 'Configurador', 'CFGCARACT', 'Características del Configurador', 'Expertis.Application.ERP.Configurador', 'Cyrinex.Expertis.Application.ERP.Configurador.MntoCaracteristicaConfig');
