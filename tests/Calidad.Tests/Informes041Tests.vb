@@ -39,9 +39,12 @@
         End Try
     End Sub
 
-    ''' <summary>The period's expenses (per order, per asset): the rows the query shows, between its control dates.</summary>
-    <TestCase("CIOTGASTOSPER", "GOT", 3)>
-    <TestCase("CIACTIVOHORA", "GastosAct", 1)>
+    ''' <summary>
+    ''' The period's expenses (per order, per asset): the rows the query shows, between its control dates
+    ''' (079's seeded work order OT-P079, of no asset, is one order and one asset more).
+    ''' </summary>
+    <TestCase("CIOTGASTOSPER", "GOT", 4)>
+    <TestCase("CIACTIVOHORA", "GastosAct", 2)>
     Public Sub GastosDelPeriodoImprimenLasFilasEntreSusFechas(ByVal programa As String, ByVal [alias] As String, ByVal filas As Integer)
         Dim form As CIMnto = DirectCast(Ayudas.Abrir(programa), CIMnto)
         Try
