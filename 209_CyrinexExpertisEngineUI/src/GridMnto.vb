@@ -659,7 +659,7 @@ Partial Public Class GridMnto
      ElseIf rInfo.ReporType = ReportType.ListReport Or rInfo.ReporType = ReportType.RecordReport Then
        mustExport = True
        If rInfo.ReporType = ReportType.ListReport Then
-         report.DataSource = Me.Grid
+         report.DataSource = Me.Grid.DataSource
          mustExport = False
        ElseIf rInfo.ReporType = ReportType.RecordReport Then
          Dim pk As DataTable

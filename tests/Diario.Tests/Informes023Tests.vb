@@ -1,5 +1,6 @@
 ' 023 Diario: the accumulated balances of an account print what the query shows, with the year's and
-' the account's names and the currencies' decimals (issue 46).
+' the account's names and the currencies' decimals (issue 46). The chart of accounts MEJERCONT opens on
+' its year prints the accounts of the range and levels its pre-print dialog gives (issue 69).
 <TestFixture()> Public Class Informes023Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -27,6 +28,29 @@
         Dim doc As Object = Ayudas.Documento()
         StringAssert.Contains("DIA24", doc.DataDefinition.FormulaFields("IDEjercicio").Text)
         StringAssert.Contains("572000001", doc.DataDefinition.FormulaFields("IDCContable").Text)
+    End Sub
+
+    <Test()> Public Sub PlanContableImprimeLasCuentasDelRangoDelDialogo()
+        Dim ejercicios As SimpleMnto = DirectCast(Ayudas.Abrir("MEJERCONT"), SimpleMnto)
+        Ayudas.SinMensajes(Sub() ejercicios.NavigateToPrimaryKey(New Object() {"DIA24"}))
+        Assert.IsEmpty(Ayudas.Accion(ejercicios, "Plan Contable", Function(t As String) DialogResult.OK))
+        Dim plan As Form = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.GetType().Name = "MntoPlanCont")
+        Dim print As Janus.Windows.UI.CommandBars.UICommand = DirectCast(plan.GetType().GetProperty("Print", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(plan, Nothing), Janus.Windows.UI.CommandBars.UICommand)
+        Dim cmd As Janus.Windows.UI.CommandBars.UICommand = print.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().First(Function(c) TypeOf c.Tag Is ReportInfo AndAlso DirectCast(c.Tag, ReportInfo).Alias = "LPLAN")
+        ' The dialog: the auxiliary accounts from 430000001 to 600000001.
+        Assert.IsEmpty(Ayudas.Responder(Sub() cmd.PerformClick(), Function(t) DialogResult.OK,
+                                        Sub(f)
+                                            Ayudas.Control(Of AdvSearch)(f, "advCuentaDesde").Text = "430000001"
+                                            Ayudas.Control(Of AdvSearch)(f, "advCuentaHasta").Text = "600000001"
+                                            Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(f, "chkAuxiliar").Checked = True
+                                            Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmbAceptar").PerformClick()
+                                        End Sub))
+        CollectionAssert.AreEqual(New String() {"430000001", "572000001", "600000001"},
+                                  Ayudas.Informe().Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDCContable"))).OrderBy(Function(c) c).ToArray())
+        Dim doc As Object = Ayudas.Documento()
+        StringAssert.Contains("DIA24", doc.DataDefinition.FormulaFields("Ejercicio").Text)
+        StringAssert.Contains("430000001", doc.DataDefinition.FormulaFields("CuentaDesde").Text)
+        StringAssert.Contains("600000001", doc.DataDefinition.FormulaFields("CuentaHasta").Text)
     End Sub
 
 End Class
