@@ -1,6 +1,6 @@
 ' 125 CosteStd: the standard cost query (Stocks > Costes > Coste Estándar) and the article's standard
 ' cost record (Ficha de Coste Estándar), opened from their menu items; the last cost worked out down the
-' structure and its pass to standard.
+' structure and its pass to standard; the record's print of the cost's breakdowns (issue 69).
 <TestFixture()> Public Class CosteStdTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -52,6 +52,30 @@
         Dim tornillo As Integer = Ayudas.Fila(materiales, "IDComponente", "C125-TORNILLO")
         Assert.AreEqual(8.8, CDbl(materiales.GetRow(tornillo).Cells("CantidadAcumulada").Value), 0.000001)
         Assert.AreEqual(20.88, CDbl(materiales.GetRow(Ayudas.Fila(materiales, "IDComponente", "C125-ARMAZON")).Cells("CosteStdA").Value), 0.000001)
+    End Sub
+
+    ''' <summary>
+    ''' The record prints the breakdowns of today's calculation: at the first level the article's cost with
+    ''' its top and frame (level 1) as materials, multilevel every component of the calculation.
+    ''' </summary>
+    <Test()> Public Sub FichaCosteEstandarImprimeLosDesglosesDelCalculo()
+        ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf ArticuloCosteEstandar.CosteEstandarArticulo, "C125-MESA")
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MCSTD"), SimpleMnto)
+        Ayudas.SinMensajes(Sub() form.GotoRecord(DataProviderActions.Filter, New StringFilterItem("IDArticulo", "C125-MESA")))
+        For Each [alias] As String In New String() {"CSTDPN", "CULTPN"}
+            Assert.IsEmpty(Ayudas.Imprimir(form, [alias]))
+            Dim d As CrystalDecisions.CrystalReports.Engine.ReportDocument = Ayudas.Documento()
+            Assert.AreEqual("C125-MESA", CStr(Ayudas.Informe().Rows.Cast(Of DataRow)().Single()("IDArticulo")))
+            StringAssert.Contains("PRIMER NIVEL", Ayudas.Formula(d, "TituloPagina"))
+            CollectionAssert.AreEquivalent(New String() {"C125-ARMAZON", "C125-TABLERO"},
+                DirectCast(d.Subreports("CosteMatPrimerNivel").Database.Tables(0).DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("IDComponente"))).ToArray())
+        Next
+        StringAssert.Contains("1", Ayudas.Formula(Ayudas.Documento(), "EstandarOUltimo"))
+        For Each [alias] As String In New String() {"CSTDMN", "CULTMN"}
+            Assert.IsEmpty(Ayudas.Imprimir(form, [alias]))
+            Assert.AreEqual(5, Ayudas.Informe().Rows.Count)
+            StringAssert.Contains("MULTI NIVEL", Ayudas.Formula(Ayudas.Documento(), "TituloPagina"))
+        Next
     End Sub
 
     <Test()> Public Sub PasoAEstandarDeUnArticuloSinCalcularEsUnError()
