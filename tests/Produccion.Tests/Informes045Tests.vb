@@ -2,7 +2,8 @@ Imports Cyrinex.Expertis.Engine.UI
 Imports System.Windows.Forms
 
 ' 045 OrdenFabricacion: the reports its queries print from their print command and the order's series
-' start control its operations' action prints, on the seeded order OF045-0001 (990450, started).
+' start control its operations' action prints, on the seeded order OF045-0001 (990450, started); the
+' order its record prints (issue 69).
 <TestFixture()> Public Class Informes045Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -94,6 +95,23 @@ Imports System.Windows.Forms
             Assert.AreEqual("({OFCTRLISERIE.IDOrden} =  990450)", Ayudas.Documento().RecordSelectionFormula)
         Finally
             Ayudas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>The order's record prints the order, launched first if the user says so.</summary>
+    <Test()> Public Sub OrdenImprimeLaOrdenYLaLanza()
+        Dim bo As New Cyrinex.Expertis.Business.Produccion.OrdenFabricacion
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MORDFABR"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {990450})
+            CollectionAssert.AreEqual(New String() {"¿Desea cambiar el Estado de la OF a Lanzada?."}, Ayudas.Imprimir(form, "IMOF", Function(t As String) DialogResult.Yes))
+            Assert.AreEqual("({IMOF.IDOrden} =  990450)", Ayudas.Documento().RecordSelectionFormula)
+            Assert.AreEqual(CInt(enumofEstado.ofeLanzada), CInt(bo.SelOnPrimaryKey(990450).Rows(0)("Estado")))
+        Finally
+            Ayudas.Cerrar()
+            Dim dt As DataTable = bo.SelOnPrimaryKey(990450)
+            dt.Rows(0)("Estado") = CInt(enumofEstado.ofeIniciada)
+            bo.Update(dt)
         End Try
     End Sub
 
