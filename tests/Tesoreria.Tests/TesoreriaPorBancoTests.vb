@@ -2,7 +2,7 @@
 ' Previsión): balance, overdue and period payments and collections, remittances and what is left;
 ' the detail of a bank's payments, whose due date is changed and saved through it; the rule the
 ' screen rests on (BancoPropio.CalcularTesoreriaPorBanco) without overdue items and with an open
-' period.
+' period; the treasury printed from its print command (issue 69).
 <TestFixture()> Public Class TesoreriaPorBancoTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -43,6 +43,24 @@
         Assert.AreEqual(950.0, CDbl(b2("Total")))
         ' The screen's totals add every bank's.
         Assert.AreEqual(CDbl(dt.Compute("SUM(Total)", Nothing)), CDbl(Ayudas.Control(Of NumericTextBox)(form, "fwiTotal").Value), 0.001)
+    End Sub
+
+    ' The treasury by bank prints the banks the query shows, with its dates and the overdue columns.
+    <Test()> Public Sub CITesoreriaPorBancoImprimeLosBancosDeLaConsulta()
+        Dim form As CIMntoBase = DirectCast(Ayudas.Abrir("CITESORERIABANCO"), CIMntoBase)
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "fwiAtrasos").Checked = True
+        Ayudas.Valor(form, "fwiFechaDesde", Today)
+        Ayudas.Valor(form, "fwiFechaHasta", Today.AddDays(10))
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Dim dt As DataTable = DirectCast(Ayudas.Control(Of Grid)(form, "Grid").DataSource, DataTable)
+        Assert.IsEmpty(Ayudas.Imprimir(form, "TESB"))
+        Dim informe As DataTable = Ayudas.Informe()
+        Assert.AreEqual(dt.Rows.Count, informe.Rows.Count)
+        Assert.AreEqual(1850.0, CDbl(Fila(informe, "BPTES1")("Total")))
+        Dim doc As Object = Ayudas.Documento()
+        StringAssert.Contains(CStr(Today.AddDays(10)), doc.DataDefinition.FormulaFields("FechaHasta").Text)
+        StringAssert.Contains("-1", doc.DataDefinition.FormulaFields("Atrasados").Text)
+        Assert.AreEqual(dt.Rows.Count, DirectCast(doc.Subreports("rptSubTesoreriaLineas").Database.Tables(0).DataSource, DataSet).Tables(0).Rows.Count)
     End Sub
 
     <Test()> Public Sub ElDetalleDePagosCambiaElVencimiento()
