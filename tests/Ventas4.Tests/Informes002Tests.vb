@@ -1,7 +1,8 @@
 ' 002 AlbaranVenta: the reports of issue 46 printed from the Shell as a user prints them: MALB's print
 ' command lists the valued note of services and the quality certificate (each refused where its
 ' handler says), and NOTATRANSP's "Imprimir Nota" binds the notes it groups, or those of every company;
-' its valued note (AV) prints the note through the auxiliary table (issue 52).
+' its valued note (AV) prints the note through the auxiliary table (issue 52). CIGASTDIST's distributors'
+' letter, with its dialog's dates, and commissions list print by the credit notes' invoices it shows (issue 69).
 <TestFixture()> Public Class Informes002Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -85,6 +86,27 @@
         Finally
             Sql("UPDATE tbAlbaranVentaCabecera SET IDDireccion = NULL, IDFormaEnvio = NULL, NotaTransportista = NULL, NBultos = NULL WHERE IDAlbaran IN (990021, 990022)")
         End Try
+    End Sub
+
+    ''' <summary>The credited deliveries listed, the commissions and the letter (from its dialog's date) select their two credit notes' invoices.</summary>
+    <Test()> Public Sub GastosDistribucionImprimeLaCartaYLasComisionesDeSusFacturas()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIGASTDIST"), CIMnto)
+        Ayudas.Valor(form, "CmbAbonoPdte", 0)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.IsEmpty(Ayudas.Imprimir(form, "COMISDIS"))
+        Assert.AreEqual("({COMISDIS.IDFacturaAbono} in [ 20695, 20696])", Ayudas.Documento().RecordSelectionFormula)
+        Dim print As Janus.Windows.UI.CommandBars.UICommand = DirectCast(form.GetType().GetProperty("Print", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(form, Nothing), Janus.Windows.UI.CommandBars.UICommand)
+        Dim cmd As Janus.Windows.UI.CommandBars.UICommand = print.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().First(Function(c) TypeOf c.Tag Is ReportInfo AndAlso DirectCast(c.Tag, ReportInfo).Alias = "CARTADIS")
+        Assert.IsEmpty(Ayudas.Responder(Sub() cmd.PerformClick(), Function(t) DialogResult.OK,
+                                        Sub(f)
+                                            Dim desde As DateTimePicker = Ayudas.Control(Of DateTimePicker)(f, "dtpFechaDesde")
+                                            desde.Checked = True
+                                            desde.Value = #6/1/2026#
+                                            Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmdAceptar").PerformClick()
+                                        End Sub))
+        Dim doc As Object = Ayudas.Documento()
+        Assert.AreEqual("({CARTADIS.IDFacturaAbono} in [ 20695, 20696])", doc.RecordSelectionFormula)
+        StringAssert.Contains(CStr(#6/1/2026#), doc.DataDefinition.FormulaFields("FechaDesde").Text)
     End Sub
 
 End Class
