@@ -72,4 +72,111 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The movement's detail tab of its collections or payments (its doubtful candidates), with the
+    ''' candidate chosen: the screen as "Contabilizar Cobro"/"Contabilizar Pago" finds it.
+    ''' </summary>
+    Private Shared Function Candidato(ByVal form As FormBase, ByVal movimiento As Integer, ByVal tab As String, ByVal rejilla As String, ByVal clave As String, ByVal id As Integer) As Cyrinex.Expertis.Engine.UI.Grid
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboProcesados").Value = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumProcesados.SinFiltro)
+        Dim movimientos As GridEX = Pantallas.Campo(Of GridEX)(form, "GridMovimientos")
+        Pantallas.SinMensajes(Sub() movimientos.Row = Pantallas.Fila(movimientos, "IDMovimiento", CStr(movimiento)))
+        Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(form, "cmdMostrarDetalle").PerformClick())
+        Dim tabs As Janus.Windows.UI.Tab.UITab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITab)(form, "TabProcesados")
+        Pantallas.SinMensajes(Sub() tabs.SelectedTab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITabPage)(form, tab))
+        Dim grid As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Grid)(form, rejilla)
+        Pantallas.SinMensajes(Sub() grid.Row = Pantallas.Fila(grid, clave, CStr(id)))
+        Return grid
+    End Function
+
+    ''' <summary>The grid's posting action: the simulation it opens (CISIMUCONT) and its lines, with no message on the way.</summary>
+    Private Shared Function Simular(ByVal grid As Cyrinex.Expertis.Engine.UI.Grid, ByVal accion As String, ByRef asiento As DataTable) As Form
+        Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(grid, accion).Invoke(), DialogResult.OK))
+        Dim simulacion As Form = ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+        asiento = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+        Return simulacion
+    End Function
+
+    ''' <summary>The one line of the entry on this account, on this side and of this amount.</summary>
+    Private Shared Sub Apunte(ByVal asiento As DataTable, ByVal cuenta As String, ByVal dh As String, ByVal importe As Double)
+        Dim lineas As List(Of DataRow) = asiento.AsEnumerable().Where(Function(r) CStr(r("IDCContable")) = cuenta).ToList()
+        Assert.AreEqual(1, lineas.Count, cuenta)
+        Assert.AreEqual(dh, CStr(lineas(0)("DH")), cuenta)
+        Assert.AreEqual(importe, CDbl(lineas(0)(If(dh = "D", "ImpDebeA", "ImpHaberA"))), 0.001, cuenta)
+    End Sub
+
+    Private Shared Function Diario(ByVal documento As Integer, ByVal tipo As Integer) As Integer
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("IDDocumento", documento))
+        f.Add(New NumberFilterItem("IDTipoApunte", tipo))
+        Return New DataEngine().Filter("tbDiarioContable", f).Rows.Count
+    End Function
+
+    ''' <summary>
+    ''' The credit of 300 (movement 230011) whose candidate is the customer's due DIAFV-1: "Contabilizar
+    ''' Cobro" shows the bank's account of the statement debited and the customer's credited; Aceptar
+    ''' writes the collection's entry, marks it posted and links the movement to it; "Descontabilizar
+    ''' Cobro" removes it.
+    ''' </summary>
+    <Test()> Public Sub ContabilizaElCobroDelMovimientoYLoDescontabiliza()
+        Dim bo As New CSB43Movimientos
+        Try
+            Dim form As FormBase = AbrirExtracto()
+            Dim cobros As Cyrinex.Expertis.Engine.UI.Grid = Candidato(form, 230011, "TabPageCobros", "GridCobros", "IDCobro", 230011)
+            Dim asiento As DataTable = Nothing
+            Dim simulacion As Form = Simular(cobros, "Contabilizar Cobro", asiento)
+            Assert.AreEqual(2, asiento.Rows.Count)
+            Apunte(asiento, "572000001", "D", 300)
+            Apunte(asiento, "430000001", "H", 300)
+
+            Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+            Assert.AreEqual(2, Diario(230011, 2))
+            Assert.AreNotEqual(0, CInt(New Cobro().GetItemRow(230011)("Contabilizado")))
+            Assert.AreEqual(230011, CInt(bo.SelOnPrimaryKey(230011).Rows(0)("IDCobro")))
+
+            cobros = Candidato(form, 230011, "TabPageCobros", "GridCobros", "IDCobro", 230011)
+            Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(cobros, "Descontabilizar Cobro").Invoke(), DialogResult.Yes)
+            Assert.AreEqual(0, Diario(230011, 2))
+            Assert.AreEqual(0, CInt(New Cobro().GetItemRow(230011)("Contabilizado")))
+        Finally
+            Dim dt As DataTable = bo.SelOnPrimaryKey(230011)
+            dt.Rows(0)("IDCobro") = DBNull.Value
+            dt.Rows(0)("IDApunte") = DBNull.Value
+            dt.Rows(0)("IDCobrosDudosos") = "230011"
+            bo.Update(dt)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The charge of 200 (movement 230012) whose candidate is the supplier's due DIAFC-1: "Contabilizar
+    ''' Pago" shows the supplier's account debited and the bank's credited; Aceptar writes the payment's
+    ''' entry and marks it posted; "Descontabilizar Pago" removes it.
+    ''' </summary>
+    <Test()> Public Sub ContabilizaElPagoDelMovimientoYLoDescontabiliza()
+        Dim bo As New CSB43Movimientos
+        Try
+            Dim form As FormBase = AbrirExtracto()
+            Dim pagos As Cyrinex.Expertis.Engine.UI.Grid = Candidato(form, 230012, "TabPagePagos", "GridPagos", "IDPago", 230011)
+            Dim asiento As DataTable = Nothing
+            Dim simulacion As Form = Simular(pagos, "Contabilizar Pago", asiento)
+            Assert.AreEqual(2, asiento.Rows.Count)
+            Apunte(asiento, "400000001", "D", 200)
+            Apunte(asiento, "572000001", "H", 200)
+
+            Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+            Assert.AreEqual(2, Diario(230011, 3))
+            Assert.AreNotEqual(0, CInt(New Pago().GetItemRow(230011)("Contabilizado")))
+
+            pagos = Candidato(form, 230012, "TabPagePagos", "GridPagos", "IDPago", 230011)
+            Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(pagos, "Descontabilizar Pago").Invoke(), DialogResult.Yes)
+            Assert.AreEqual(0, Diario(230011, 3))
+            Assert.AreEqual(0, CInt(New Pago().GetItemRow(230011)("Contabilizado")))
+        Finally
+            Dim dt As DataTable = bo.SelOnPrimaryKey(230012)
+            dt.Rows(0)("IDPago") = DBNull.Value
+            dt.Rows(0)("IDApunte") = DBNull.Value
+            dt.Rows(0)("IDPagosDudosos") = "230011"
+            bo.Update(dt)
+        End Try
+    End Sub
+
 End Class

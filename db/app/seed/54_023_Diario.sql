@@ -54,3 +54,25 @@ INSERT INTO tbcsb43movimientos (idmovimiento, idcsb43, linea, fechaoperacion, fe
 VALUES (230001, 230001, 1, '2024-01-15', '2024-01-15', '02', 'H', 1000, 'Cobro venta al contado', 'DIA24', 'DIA24', true, 230001, NULL, 2),
        (230002, 230001, 2, '2024-01-20', '2024-01-20', '12', 'D', 250, 'Cargo pendiente', 'DIA24', 'DIA24', false, NULL, '230002', 1)
 ON CONFLICT DO NOTHING;
+
+-- The collection and the payment the statement's movements 230011 and 230012 bring (their
+-- doubtful candidates), for the reconciliation's "Contabilizar Cobro" and "Contabilizar Pago": a
+-- customer's due of 300 on his account and a supplier's of 200 on his, neither posted; the own
+-- bank's account is the statement's.
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+VALUES ('DIA24', '400000001', 'Proveedor Diario', true)
+ON CONFLICT DO NOTHING;
+UPDATE tbmaestrobancopropio SET ccontable = '572000001' WHERE idbancopropio = 'DIABAN';
+INSERT INTO tbcobro (idcobro, nfactura, idcliente, idmoneda, cambioa, cambiob, fechavencimiento, impvencimiento,
+                     impvencimientoa, impvencimientob, situacion, contabilizado, ccontable)
+VALUES (230011, 'DIAFV-1', 'V001CLI', 'EUR', 1, 1, '2024-02-10', 300, 300, 300, 0, 0, '430000001')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbpago (idpago, nfactura, idproveedor, idmoneda, cambioa, cambiob, fechavencimiento, impvencimiento,
+                    impvencimientoa, impvencimientob, situacion, contabilizado, ccontable)
+VALUES (230011, 'DIAFC-1', 'A4PROV', 'EUR', 1, 1, '2024-02-12', 200, 200, 200, 0, 0, '400000001')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbcsb43movimientos (idmovimiento, idcsb43, linea, fechaoperacion, fechavalor, conceptocomun, dh, importe,
+                                descripcion, idejerciciooperacion, idejerciciovalor, procesado, idcobrosdudosos, idpagosdudosos, codigosaldo)
+VALUES (230011, 230001, 5, '2024-02-10', '2024-02-10', '02', 'H', 300, 'Cobro DIAFV-1', 'DIA24', 'DIA24', false, '230011', NULL, 2),
+       (230012, 230001, 6, '2024-02-12', '2024-02-12', '12', 'D', 200, 'Pago DIAFC-1', 'DIA24', 'DIA24', false, NULL, '230011', 1)
+ON CONFLICT DO NOTHING;
