@@ -182,13 +182,13 @@ Public Class CIRegularizacionDivisas
                                           Handles AdvIDMoneda.SetPredefinedFilter
 
         If Engine.Global.Length(Me.AdvIDEjercicio.Value) > 0 Then
-            ' Divisa de A del ejercicio
+            ' Divisas distintas de la A del ejercicio (las que se regularizan)
             e.Filter.Add(New Engine.StringFilterItem("IDMoneda", _
-            Engine.FilterOperator.Equal, _
+            Engine.FilterOperator.NotEqual, _
             AdvIDEjercicio.SelectedRow()("MonedaA")))
 
         ElseIf Engine.Global.Length(Me.mMonInternaA) > 0 Then
-            e.Filter.Add(New Engine.StringFilterItem("IDMoneda", Engine.FilterOperator.Equal, Me.mMonInternaA))
+            e.Filter.Add(New Engine.StringFilterItem("IDMoneda", Engine.FilterOperator.NotEqual, Me.mMonInternaA))
         End If
 
     End Sub

@@ -56,9 +56,45 @@
 
     <Test()> Public Sub ElPlanContableMuestraLasCuentasDelEjercicio()
         Dim plan As DataTable = New PlanContable().Filter(New StringFilterItem("IDEjercicio", Ejercicio))
-        Assert.AreEqual(5, plan.Rows.Count)
+        ' Its five accounts and the supplier's the reconciliation's payment is posted on (400000001).
+        Assert.AreEqual(6, plan.Rows.Count)
         Dim form As Form = Pantallas.Abrir("MPLAN")
         Assert.IsNotNull(form)
+    End Sub
+
+    ' The currency regularisation (CIREGDIV) of the year DIV24 in dollars on 2024-06-30: the dollar bank
+    ' account (1000 USD booked at 850) is listed at the day's rate (0.9, 900), and its "Asiento
+    ' Regularización" shows the 50 of difference debited to it and credited to the exchange gains;
+    ' Aceptar writes the entry to the year's journal.
+    <Test()> Public Sub LaRegularizacionDeDivisasLlevaLaDiferenciaAlBancoYALasGanancias()
+        Dim form As CIMnto = Nothing
+        Pantallas.Responder(Sub() form = CType(ShellSession.OpenProgram("CIREGDIV"), CIMnto), DialogResult.OK)
+        Pantallas.Campo(Of AdvSearch)(form, "AdvIDEjercicio").Value = "DIV24"
+        Pantallas.Campo(Of CalendarBox)(form, "cbxFecha").Value = #6/30/2024#
+        Dim moneda As AdvSearch = Pantallas.Campo(Of AdvSearch)(form, "AdvIDMoneda")
+        moneda.Value = "USD"
+        Pantallas.Salir(moneda)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Dim cuentas As DataTable = Pantallas.Datos(form.Grid)
+        Assert.AreEqual({"572000002"}, cuentas.AsEnumerable.Select(Function(r) CStr(r("IDCContable"))).ToArray)
+        Assert.AreEqual(900, CDbl(cuentas.Rows(0)("ImpCambioA")), 0.001)
+        form.CheckRecord(0)
+        Dim textos As List(Of String) = Pantallas.Accion(form, "Asiento Regularización", Function(f, t) DialogResult.OK)
+        CollectionAssert.IsEmpty(textos)
+        Dim simulacion As Form = ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+        Dim simulados As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+        Assert.AreEqual(2, simulados.Rows.Count)
+        Dim banco As DataRow = simulados.Select("IDCContable = '572000002'").Single()
+        Assert.AreEqual({"D", 50.0}, {banco("DH"), CDbl(banco("ImpDebeA"))})
+        Dim ganancia As DataRow = simulados.Select("IDCContable = '768000000'").Single()
+        Assert.AreEqual({"H", 50.0}, {ganancia("DH"), CDbl(ganancia("ImpHaberA"))})
+
+        CollectionAssert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+        Dim filtro As New Filter
+        filtro.Add(New StringFilterItem("IDEjercicio", "DIV24"))
+        filtro.Add(New NumberFilterItem("IDTipoApunte", CInt(Cyrinex.Expertis.Business.BusinessEnum.enumDiarioTipoApunte.Regularizacion)))
+        Dim escritos As DataTable = New DiarioContable().Filter(filtro)
+        CollectionAssert.AreEquivalent({"572000002", "768000000"}, escritos.AsEnumerable.Select(Function(r) CStr(r("IDCContable"))).ToArray)
     End Sub
 
     ' The predefined purchase (250 to 600, 250 from 572) simulated on 2024-02-10 and posted from the

@@ -32,10 +32,12 @@ CREATE TABLE IF NOT EXISTS "tbDiarioContableExportado" (
 
 -- The views the journal screens read (their grids, searches and lookups).
 -- The journal (CIDIARIO and its variants): each line with its account's and year's descriptions,
--- its entry type and whether it has a cost-centre split.
+-- its entry type, whether it has a cost-centre split, and its currency and amount in it under the
+-- names the currency regularisation's SQL reads (Divisa, ImpDivisa; 073 GetSqlRegularizacionDivisas).
 CREATE OR REPLACE VIEW "vCtlCIDiarioCont" AS
     SELECT d.*, p."DescCContable", p."Analitica", p."Analitica" AS "CuentaAnalitica", e."DescEjercicio", t."DescTipoApunte",
-           CASE WHEN EXISTS (SELECT 1 FROM "tbDiarioContableCentro" c WHERE c."IDApunte" = d."IDApunte") THEN 1 ELSE 0 END AS "ExisteDesglose"
+           CASE WHEN EXISTS (SELECT 1 FROM "tbDiarioContableCentro" c WHERE c."IDApunte" = d."IDApunte") THEN 1 ELSE 0 END AS "ExisteDesglose",
+           d."IDMoneda" AS "Divisa", d."ImpMoneda" AS "ImpDivisa"
       FROM "tbDiarioContable" d
       LEFT JOIN "tbPlanContable" p ON p."IDEjercicio" = d."IDEjercicio" AND p."IDCContable" = d."IDCContable"
       LEFT JOIN "tbMaestroEjercicio" e ON e."IDEjercicio" = d."IDEjercicio"

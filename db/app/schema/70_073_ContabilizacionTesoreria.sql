@@ -52,3 +52,7 @@ SELECT CAST(NULL AS uuid) AS "IDProcess", p."IDPago", p."Contabilizado", d."IDEj
 -- added since (the exercise they were posted in, which its unposting reads, and the ones above).
 CREATE OR REPLACE VIEW "frmCobros" AS SELECT c.* FROM "tbCobro" c;
 CREATE OR REPLACE VIEW "frmPagos" AS SELECT p.* FROM "tbPago" p;
+
+-- The currency regularisation (PrcContabilizacionRegDivisas, CIREGDIV): whether an account's
+-- regularisation is reversed at the start of the next period (fCContableDobleAsiento).
+ALTER TABLE "tbPlanContable" ADD COLUMN IF NOT EXISTS "DobleAsiento" boolean DEFAULT false;

@@ -21,3 +21,12 @@ INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable
     ('PAG073', 'Pago', 'CuentaNegativa', '668000000', 'D', ' Diferencia de cambio', true),
     ('PAG073', 'Pago', 'CuentaPositiva', '768000000', 'H', ' Diferencia de cambio', true)
 ON CONFLICT DO NOTHING;
+
+-- The currency regularisation (PrcCrearAsientoRegDivisas): the difference of a foreign currency
+-- account's balance at the new rate on the account (CuentaDivisa; the template's where it has none),
+-- against an exchange gain (CuentaPositiva) or loss (CuentaNegativa).
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('DIV073', 'RegDivisa', 'CuentaDivisa', '572000000', 'D', ' Regularización {IDCContable}', true),
+    ('DIV073', 'RegDivisa', 'CuentaPositiva', '768000000', 'H', ' Regularización {IDCContable}', true),
+    ('DIV073', 'RegDivisa', 'CuentaNegativa', '668000000', 'D', ' Regularización {IDCContable}', true)
+ON CONFLICT DO NOTHING;
