@@ -137,6 +137,8 @@ Public Class DiarioCaja
             ' The conversion always uses the cached MonedaA currency and its A and B rates,
             ' whatever currency the row carries.
             Dim moneda As MonedaInfo = services.GetService(Of MonedaCache)().MonedaA
+            ' The cash screens' grids take the amount as ImporteA: with no Importe it is the amount.
+            If Nz(data("Importe"), 0) = 0 Then data("Importe") = data("ImporteA")
             Dim vab As ValoresAyB = New ValoresAyB(data, moneda.ID, moneda.CambioA, moneda.CambioB)
             ProcessServer.ExecuteTask(Of ValoresAyB, IPropertyAccessor)(AddressOf NegocioGeneral.MantenimientoValoresAyB, vab, services)
         End If
