@@ -70,8 +70,9 @@ Partial Public Class ContabilizacionFianzaAlquiler
             Next
 
             Dim filtro As New Filter
-            ' Zero-amount rows are left out, and so are rows whose status is already Todas.
-            filtro.Add(New NumberFilterItem("Importe", FilterOperator.Distinct, 0))
+            ' Only the deposit's collection is posted (its compensation, negative, stays to be
+            ' compensated), and no row whose status is already Todas.
+            filtro.Add(New NumberFilterItem("Importe", FilterOperator.GreaterThan, 0))
             filtro.Add(filtroCobros)
             filtro.Add(New NumberFilterItem("Contabilizado", FilterOperator.NotEqual, enumContabilizado.Todas))
 

@@ -206,8 +206,8 @@ Public Class FianzaAlquiler
                     Next
 
                     If Not _error Then
-                        dr("IDCobroContabilizacion") = IDCobroCompensacion
-                        dr("IDCobroCompensacion") = IDCobroContabilizacion
+                        dr("IDCobroContabilizacion") = IDCobroContabilizacion
+                        dr("IDCobroCompensacion") = IDCobroCompensacion
                         dr("FianzaContabilizada") = True
                         dr("FechaContabilizacion") = dr("FechaOrden")
                         hayFianzaContabilizada = True

@@ -104,4 +104,38 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The deposit of the rental ALQ-003F (db/app/seed/71_078_FianzaAlquiler.sql) typed in its job's
+    ''' card and posted ("Contabilizar Fianza": FianzaAlquiler.ADDFianza): its collection and the one
+    ''' that compensates it are written, the deposit's posted with the own bank BP078 debited and the
+    ''' customer's deposit account credited (templates FNZ073), and the job is left with its deposit
+    ''' posted; "Descontabilizar Fianza" takes the entries out of the journal and the
+    ''' collections away.
+    ''' </summary>
+    <Test()> Public Sub LaFianzaDeUnaOrdenSeContabilizaYSeDescontabiliza()
+        Const IDTrabajoFianza As Integer = 300312
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Expertis.ScreenSupport.Pantallas.Abrir("OBALQUILER"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("IDTipoApunte", CInt(enumDiarioTipoApunte.CobroFianzaAlq)))
+        Dim asiento As Func(Of String()) = Function() (From r As DataRow In New Cyrinex.Expertis.Business.Financiero.DiarioContable().Filter(f).Rows
+                                                       Select CStr(r("IDCContable") & " " & r("DH") & " " & CDbl(r("ImpApunteA")))).ToArray()
+        Try
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {300302}))
+            Expertis.ScreenSupport.Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "txtFianza").Value = 500
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() Expertis.ScreenSupport.Pantallas.Comando(form, "mnuADDFianza"))
+            Dim trabajo As DataRow = New ObraTrabajo().SelOnPrimaryKey(IDTrabajoFianza).Rows(0)
+            Assert.IsTrue(CBool(trabajo("FianzaContabilizada")))
+            Dim cobros As DataTable = New Cobro().Filter(New NumberFilterItem("IDObra", 300302))
+            CollectionAssert.AreEquivalent({"500 1", "-500 0"}, (From r As DataRow In cobros.Rows Select CDbl(r("ImpVencimientoA")) & " " & CInt(r("Contabilizado"))).ToArray())
+            f.Add(New NumberFilterItem("IDDocumento", CInt(trabajo("IDCobroContabilizacion"))))
+            CollectionAssert.AreEquivalent({"572000078 D 500", "180000078 H -500"}, asiento())
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() Expertis.ScreenSupport.Pantallas.Comando(form, "mnuDeleteFianza"))
+            CollectionAssert.IsEmpty(asiento())
+            Assert.AreEqual(0, New Cobro().Filter(New NumberFilterItem("IDObra", 300302)).Rows.Count)
+            Assert.IsFalse(CBool(New ObraTrabajo().SelOnPrimaryKey(IDTrabajoFianza).Rows(0)("FianzaContabilizada")))
+        Finally
+            Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
