@@ -339,6 +339,110 @@
         Assert.AreEqual("INMEL", Ayudas.Control(Of AdvSearch)(form, "AdvIDContador").Text)
     End Sub
 
+    ''' <summary>
+    ''' The simulation (CISIMUCONT) that a write-off action of MELAMORT opens on INM-EL4 or INM-EL5 (lathes
+    ''' of 6000 and 4800 from invoice FC-INM-2, on the machinery account 213000001), its dialogs worked by
+    ''' <paramref name="dialogo"/>; and the one line of its entry on an account.
+    ''' </summary>
+    Private Shared Function SimularBaja(ByVal form As SimpleMnto, ByVal accion As String, ByVal dialogo As System.Action(Of Form)) As Form
+        Assert.IsEmpty(Ayudas.Accion(form, accion, Function(t As String) DialogResult.OK, dialogo))
+        Return ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+    End Function
+
+    Private Shared Sub Apunte(ByVal asiento As DataTable, ByVal cuenta As String, ByVal dh As String, ByVal importe As Double)
+        Dim lineas As DataRow() = asiento.Select("IDCContable = '" & cuenta & "'")
+        Assert.AreEqual(1, lineas.Length, cuenta)
+        Assert.AreEqual(dh, CStr(lineas(0)("DH")), cuenta)
+        Assert.AreEqual(importe, CDbl(lineas(0)(If(dh = "D", "ImpDebeA", "ImpHaberA"))), 0.001, cuenta)
+    End Sub
+
+    Private Shared Function Asientos(ByVal elemento As String, ByVal tipo As enumDiarioTipoApunte) As DataTable
+        Dim f As New Filter
+        f.Add(New StringFilterItem("NDocumento", elemento))
+        f.Add(New NumberFilterItem("IDTipoApunte", CInt(tipo)))
+        Return New DiarioContable().Filter(f)
+    End Function
+
+    ''' <summary>
+    ''' "Dar de Baja" on INM-EL4 (6000, 1200 depreciated): the fund debited with what it depreciated, the
+    ''' loss with what was left, the machine's account of its invoice line credited with its value;
+    ''' Aceptar writes the entry and the element is written off.
+    ''' </summary>
+    <Test()> Public Sub DarDeBajaUnElementoAsientaElFondoLaPerdidaYSuValor()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
+        Dim ea As New ElementoAmortizable
+        Try
+            form.NavigateToPrimaryKey(New Object() {"INM-EL4"})
+            Application.DoEvents()
+            Dim simulacion As Form = SimularBaja(form, "Dar de Baja", _
+                Sub(f As Form)
+                    If f.Name = "frmNuevaFecha" Then Ayudas.Control(Of AdvSearch)(f, "AdvIdEjercicio").Value = Today.Year.ToString()
+                    Ayudas.Control(Of System.Windows.Forms.Button)(f, "BtnAceptar").PerformClick()
+                End Sub)
+            Dim asiento As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+            Assert.AreEqual(3, asiento.Rows.Count)
+            Apunte(asiento, "281300001", "D", 1200)
+            Apunte(asiento, "671000001", "D", 4800)
+            Apunte(asiento, "213000001", "H", 6000)
+
+            Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+            Assert.AreEqual(3, Asientos("INM-EL4", enumDiarioTipoApunte.Bajas).Rows.Count)
+            Dim el As DataRow = ea.SelOnPrimaryKey("INM-EL4").Rows(0)
+            Assert.IsTrue(CBool(el("Baja")))
+            Assert.AreEqual(Today, CDate(el("FechaBaja")))
+        Finally
+            Dim diario As New DiarioContable
+            diario.Delete(Asientos("INM-EL4", enumDiarioTipoApunte.Bajas))
+            Dim dt As DataTable = ea.SelOnPrimaryKey("INM-EL4")
+            dt.Rows(0)("Baja") = False : dt.Rows(0)("FechaBaja") = DBNull.Value : dt.Rows(0)("IdEjercicioBaja") = DBNull.Value
+            ea.Update(dt)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' "Dar Baja parcial" of half INM-EL5 (4800, 1000 depreciated to January; 2400 written off, so 500 of
+    ''' its depreciation): the fund debited with 500, the loss with the other 1900, the machine's account
+    ''' credited with 2400; Aceptar writes the entry and leaves the element with what remains.
+    ''' </summary>
+    <Test()> Public Sub DarDeBajaParteDeUnElementoAsientaSuParteYLaDescuenta()
+        Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
+        Dim ea As New ElementoAmortizable
+        Try
+            form.NavigateToPrimaryKey(New Object() {"INM-EL5"})
+            Application.DoEvents()
+            Dim simulacion As Form = SimularBaja(form, "Dar Baja parcial", _
+                Sub(f As Form)
+                    Ayudas.Control(Of NumericTextBox)(f, "NtbVCRbaja").Value = 2400
+                    f.GetType().GetMethod("ValidarCantidadBaja", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+                    Ayudas.Control(Of AdvSearch)(f, "AdvEjercicio").Value = Today.Year.ToString()
+                    Ayudas.Control(Of System.Windows.Forms.Button)(f, "BtnAceptar").PerformClick()
+                End Sub)
+            Dim asiento As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+            Assert.AreEqual(3, asiento.Rows.Count)
+            Apunte(asiento, "281300001", "D", 500)
+            Apunte(asiento, "671000001", "D", 1900)
+            Apunte(asiento, "213000001", "H", 2400)
+
+            Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+            Assert.AreEqual(3, Asientos("INM-EL5", enumDiarioTipoApunte.BajaParcialActivoFinanciero).Rows.Count)
+            Dim el As DataRow = ea.SelOnPrimaryKey("INM-EL5").Rows(0)
+            Assert.AreEqual(2400.0, CDbl(el("ValorTotalRevalElementoA")))
+            Assert.AreEqual(500.0, CDbl(el("ValorAmortizadoElementoA")))
+        Finally
+            Dim diario As New DiarioContable
+            diario.Delete(Asientos("INM-EL5", enumDiarioTipoApunte.BajaParcialActivoFinanciero))
+            Dim r As New AmortizacionRegistro
+            r.Delete(r.Filter(New StringFilterItem("IDElemento", "INM-EL5")))
+            Dim reval As New ElementoRevalorizacion
+            reval.Delete(reval.Filter(New StringFilterItem("IdElemento", "INM-EL5")))
+            Dim dt As DataTable = ea.SelOnPrimaryKey("INM-EL5")
+            dt.Rows(0)("ValorTotalRevalElementoA") = 4800 : dt.Rows(0)("ValorTotalRevalElementoB") = 4800
+            dt.Rows(0)("ValorAmortizadoElementoA") = 1000 : dt.Rows(0)("ValorAmortizadoElementoB") = 1000
+            dt.Rows(0)("ValorNetoContableElementoA") = 3800 : dt.Rows(0)("ValorNetoContableElementoB") = 3800
+            ea.Update(dt)
+        End Try
+    End Sub
+
     <Test()> Public Sub ElBotonDeAmortizacionMuestraLaTablaDelElemento()
         Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
         form.NavigateToPrimaryKey(New Object() {"INM-EL1"})

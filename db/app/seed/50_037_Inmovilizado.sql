@@ -120,3 +120,30 @@ INSERT INTO tbfacturacompralinea (idlineafactura, idfactura, descarticulo, canti
     (370611, 370601, 'Fresadora', 1, 2400, 2400, 2400, 2400),
     (370612, 370601, 'Utillaje de la fresadora', 1, 600, 600, 600, 600)
 ON CONFLICT DO NOTHING;
+
+-- Two lathes bought on one invoice (FC-INM-2), each made an element from its line, to write off:
+-- INM-EL4 whole ("Dar de Baja"; LIN10 since 2023, depreciated to the end of 2024: 2 years of 10%),
+-- INM-EL5 in part ("Dar Baja parcial", which dates it on its last depreciation: LIN10 since two years
+-- before this one, depreciated to the end of January of this year: 25 months of 40).
+INSERT INTO tbfacturacompracabecera (idfactura, nfactura, fechafactura, cambioa, cambiob, estado)
+VALUES (370602, 'FC-INM-2', '2023-01-01', 1, 1, 0) ON CONFLICT DO NOTHING;
+INSERT INTO tbfacturacompralinea (idlineafactura, idfactura, descarticulo, cantidad, precio, importe, importea, importeb,
+                                  idccontable, estadoinmovilizado) VALUES
+    (370621, 370602, 'Torno', 1, 6000, 6000, 6000, 6000, '213000001', true),
+    (370622, 370602, 'Torno pequeño', 1, 4800, 4800, 4800, 4800, '213000001', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbmaestroelementoamortizable (idelemento, descelemento, idinmovilizado, idgrupoamortizacion, idestado,
+    idtipoelemento, fechacompra, fechainiciocontabilizacion, pormeses, amortizacionautomatica, subvencion, baja,
+    idcodigoamortizacioncontable, idcodigoamortizaciontecnica, idcodigoamortizacionfiscal, vidacontableelemento,
+    dotacioncontableelementoa, porcentajeanualcontable,
+    valortotalelementoa, valortotalelementob, valortotalrevalelementoa, valortotalrevalelementob, valorresiduala, valorresidualb,
+    valoramortizadoelementoa, valoramortizadoelementob, valornetocontableelementoa, valornetocontableelementob,
+    fechaultimacontabilizacion, mesultimocontabilizado, "añoultimocontabilizado", nfactura) VALUES
+    ('INM-EL4', 'Torno', 'INM01', 'MAQ', 'ACT', 'MAT', '2023-01-01', '2023-01-01', true, true, false, false,
+     'LIN10', 'LIN10', 'LIN10', 10, 600, 10, 6000, 6000, 6000, 6000, 0, 0, 1200, 1200, 4800, 4800, '2024-12-31', 12, 2024, 'FC-INM-2'),
+    ('INM-EL5', 'Torno pequeño', 'INM01', 'MAQ', 'ACT', 'MAT', date_trunc('year', now()) - interval '2 year', date_trunc('year', now()) - interval '2 year',
+     true, true, false, false, 'LIN10', 'LIN10', 'LIN10', 10, 480, 10, 4800, 4800, 4800, 4800, 0, 0, 1000, 1000, 3800, 3800,
+     date_trunc('year', now()) + interval '1 month' - interval '1 day', 1, extract(year FROM now()), 'FC-INM-2')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbelementoamortizablefcl (idelemento, idlineafactura, idfactura, importea, importeb) VALUES
+    ('INM-EL4', 370621, 370602, 6000, 6000), ('INM-EL5', 370622, 370602, 4800, 4800) ON CONFLICT DO NOTHING;
