@@ -162,6 +162,7 @@ Partial Public Class InversionFacturaCompra
                 ' 676, or in the Catch.
                 idContabilidadTemp = CommonMembers.MarcarRegistro(hshParam, FilterType.String, False)
                 Dim Info As New DataSimulacionContableInfoBajaElemento("", "")
+                Info.GuidSimulacion = idContabilidadTemp
                 If Length(StrEjercicioBaja) > 0 Then
                     Info.IDEjercicio = StrEjercicioBaja
                 Else

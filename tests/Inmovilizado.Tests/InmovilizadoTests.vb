@@ -443,6 +443,41 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An element made from invoice lines in INVFACCOMPRA to replace INM-EL4 (frmElementos' row with the
+    ''' element it replaces, its write-off date and year): the screen posts the write-off of INM-EL4 in
+    ''' CISIMUCONT, warning that the entry may need the asset's lines completed; Aceptar writes it.
+    ''' </summary>
+    <Test()> Public Sub UnElementoQueSustituyeAOtroDaDeBajaElDeOrigen()
+        Dim form As CIMnto = Consulta("INVFACCOMPRA")
+        Dim ea As New ElementoAmortizable
+        Try
+            Dim elementos As New DataTable
+            For Each c As String In New String() {"IDElemento", "IDElementoOrigen", "IDEjercicioBaja"}
+                elementos.Columns.Add(c, GetType(String))
+            Next
+            elementos.Columns.Add("FechaBaja", GetType(Date))
+            elementos.Rows.Add("INM-NUEVO", "INM-EL4", Today.Year.ToString(), Today)
+            Dim textos As List(Of String) = Ayudas.Responder(Sub() CallByName(form, "AccionBajaInmaterial", CallType.Method, elementos), DialogResult.OK)
+            Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+            StringAssert.StartsWith("El asiento contable quedará incompleto", textos(0))
+            Dim simulacion As Form = ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+            Dim asiento As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+            Assert.AreEqual(3, asiento.Rows.Count)
+            Apunte(asiento, "213000001", "H", 6000)
+
+            Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+            Assert.AreEqual(3, Asientos("INM-EL4", enumDiarioTipoApunte.Bajas).Rows.Count)
+            Assert.IsTrue(CBool(ea.SelOnPrimaryKey("INM-EL4").Rows(0)("Baja")))
+        Finally
+            Dim diario As New DiarioContable
+            diario.Delete(Asientos("INM-EL4", enumDiarioTipoApunte.Bajas))
+            Dim dt As DataTable = ea.SelOnPrimaryKey("INM-EL4")
+            dt.Rows(0)("Baja") = False : dt.Rows(0)("FechaBaja") = DBNull.Value : dt.Rows(0)("IdEjercicioBaja") = DBNull.Value
+            ea.Update(dt)
+        End Try
+    End Sub
+
     <Test()> Public Sub ElBotonDeAmortizacionMuestraLaTablaDelElemento()
         Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)
         form.NavigateToPrimaryKey(New Object() {"INM-EL1"})
