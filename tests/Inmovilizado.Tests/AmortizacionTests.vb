@@ -162,6 +162,65 @@
     End Sub
 
     ''' <summary>
+    ''' The run of CIAmortizSimu with analytic accounting by management centre (CANALGEST): INM-EL4's charge
+    ''' of 600 is split over its cost centres, 60% administration and 40% production, on the expense line;
+    ''' Aceptar posts the entry with its split.
+    ''' </summary>
+    <Test()> Public Sub ConAnaliticaLaAmortizacionSeRepartePorLosCentrosDeCosteDelElemento()
+        Dim proceso As Guid = Guid.NewGuid
+        Dim marcas As DataTable = Cyrinex.Expertis.Engine.Global.CreateCheckDataTable(FilterType.String)
+        marcas.Rows.Add(proceso, "INM-EL4", 600)
+        Dim motor As New DataEngine
+        motor.SaveServerChecks(marcas)
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        Dim param As DataTable = p.SelOnPrimaryKey("CANALGEST")
+        Dim antes As Object = If(param.Rows.Count > 0, param.Rows(0)("Valor"), Nothing)
+        If param.Rows.Count = 0 Then
+            param = p.AddNew() : param.Rows.Add(param.NewRow()) : param.Rows(0)("IDParametro") = "CANALGEST"
+        End If
+        param.Rows(0)("Valor") = "1"
+        p.Update(param)
+        Dim nAsiento As Integer = -1
+        Try
+            Dim info As New DataSimulacionContableInfoAmortizacion()
+            info.IDEjercicio = Today.Year.ToString()
+            info.FechaApunte = New Date(Today.Year, 1, 31)
+            info.GuidSimulacion = proceso
+            Dim simulacion As ResultContabilizacion = DirectCast(motor.RunProcess(GetType(PrcContabilizacionAmortizacionContable), New DataPrcContabilizacionAmortizacionContable(info)), ResultContabilizacion)
+            Dim gasto As DataRow = simulacion.Asientos.Select("IDCContable = '681300001'")(0)
+            Assert.AreEqual(600.0, CDbl(gasto("ImpApunteA")))
+            Dim reparto As DataRow() = simulacion.Analitica.Select("IDApunte = " & CStr(gasto("IDApunte")), "IDCentroCoste")
+            Assert.AreEqual(2, reparto.Length)
+            Assert.AreEqual("ADMMADGEN", reparto(0)("IDCentroCoste"))
+            Assert.AreEqual(360.0, CDbl(reparto(0)("ImporteA")), 0.001)
+            Assert.AreEqual("PRDBCNGEN", reparto(1)("IDCentroCoste"))
+            Assert.AreEqual(240.0, CDbl(reparto(1)("ImporteA")), 0.001)
+
+            Dim datos As New DataPrcAddApuntesAmortizacionContable(simulacion.Asientos, simulacion.Analitica, False)
+            datos.IDProcess = proceso
+            motor.RunProcess(GetType(PrcAddApuntesAmortizacionContable), datos)
+            nAsiento = CInt(New ElementoAmortizable().SelOnPrimaryKey("INM-EL4").Rows(0)("NAsiento"))
+            Dim f As New Filter
+            f.Add(New StringFilterItem("IDEjercicio", Today.Year.ToString()))
+            f.Add(New NumberFilterItem("NAsiento", nAsiento))
+            Assert.AreEqual(2, New DiarioContable().Filter(f).Rows.Count)
+        Finally
+            motor.DeleteServerChecks(proceso, FilterType.String)
+            If antes Is Nothing Then p.Delete(p.SelOnPrimaryKey("CANALGEST")) Else param.Rows(0)("Valor") = antes : p.Update(param)
+            If nAsiento >= 0 Then
+                Dim registro As DataTable = New AmortizacionRegistro().Filter(New StringFilterItem("IDElemento", "INM-EL4"))
+                ExpertisApp.ExecuteTask(Of DataTable)(AddressOf ElementoAmortizable.DeshacerAmortizacion, registro)
+                Dim e As New ElementoAmortizable
+                Dim dt As DataTable = e.SelOnPrimaryKey("INM-EL4")
+                dt.Rows(0)("ValorAmortizadoElementoA") = 1200 : dt.Rows(0)("ValorNetoContableElementoA") = 4800
+                dt.Rows(0)("ValorAmortizadoElementoB") = 1200 : dt.Rows(0)("ValorNetoContableElementoB") = 4800
+                dt.Rows(0)("FechaUltimaContabilizacion") = New Date(2024, 12, 31) : dt.Rows(0)("NAsiento") = DBNull.Value
+                e.Update(dt)
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Elements from purchase invoice lines (InversionFacturaCompra and its dialog frmElementos):
     ''' the lines marked on the server are proposed as one element (grouped by management centre),
     ''' their amounts added; saved, the element takes its plan's first instalment and the lines

@@ -34,3 +34,27 @@ SELECT s.*, g."CCPerdidasInmov",
        coalesce((SELECT sum(f."ImporteA") FROM "tbElementoAmortizableFCL" f WHERE f."IDElemento" = s."IDElemento"), 0) AS "ImporteA"
   FROM "SimulacionContableAmortizacion" s
   LEFT JOIN "tbMaestroGrupoAmortizacion" g ON g."IDGrupoAmortiz" = s."IDGrupoAmortizacion";
+
+-- With analytic accounting (CANALGEST, CANALTIPO), the depreciation run (037 CIAmortizSimu,
+-- PrcCrearAsientoAmortizacion) splits each element's charge (and adjustment) over its cost centres
+-- (tbMaestroElementoAmortizAnalitica, by their percentage), on its group's expense and fund
+-- accounts; a grant's (Subvencion) split goes with its fund.
+CREATE OR REPLACE VIEW "vNegEnlaceContableFInversionAnalitico" AS
+SELECT s."IDProcess", s."IDElemento", s."IDGrupoAmortizacion", coalesce(e."Subvencion", false) AS "Subvencion",
+       s."CCGastoAmortiz" AS "IDCContableGasto", s."CCFondoAmortiz" AS "IDCContableFondo",
+       s."CCGastoAmortizPlusvalia" AS "IDCContableGastoPlus", s."CCFondoAmortizPlusvalia" AS "IDCContableFondoPlus",
+       a."IdCentroGestion" AS "IDCentroGestion", a."IdCentroCoste" AS "IDCentroCoste",
+       (s."AmortizacionPendienteA" + s."AjusteAmortizacionA") * coalesce(a."Porcentaje", 0) / 100 AS "ImporteA",
+       (s."AmortizacionPendienteB" + s."AjusteAmortizacionB") * coalesce(a."Porcentaje", 0) / 100 AS "ImporteB"
+  FROM "SimulacionContableAmortizacion" s
+  JOIN "tbMaestroElementoAmortizable" e ON e."IDElemento" = s."IDElemento"
+  JOIN "tbMaestroElementoAmortizAnalitica" a ON a."IDElemento" = s."IDElemento";
+
+-- The same by group (parameter of the depreciation by groups), each centre's shares added up.
+CREATE OR REPLACE VIEW "vNegEnlaceContableFInversionAnaliticoGrupo" AS
+SELECT v."IDProcess", v."IDGrupoAmortizacion", v."Subvencion", v."IDCContableGasto", v."IDCContableFondo",
+       v."IDCContableGastoPlus", v."IDCContableFondoPlus", v."IDCentroGestion", v."IDCentroCoste",
+       sum(v."ImporteA") AS "ImporteA", sum(v."ImporteB") AS "ImporteB"
+  FROM "vNegEnlaceContableFInversionAnalitico" v
+ GROUP BY v."IDProcess", v."IDGrupoAmortizacion", v."Subvencion", v."IDCContableGasto", v."IDCContableFondo",
+          v."IDCContableGastoPlus", v."IDCContableFondoPlus", v."IDCentroGestion", v."IDCentroCoste";

@@ -147,3 +147,6 @@ INSERT INTO tbmaestroelementoamortizable (idelemento, descelemento, idinmoviliza
 ON CONFLICT DO NOTHING;
 INSERT INTO tbelementoamortizablefcl (idelemento, idlineafactura, idfactura, importea, importeb) VALUES
     ('INM-EL4', 370621, 370602, 6000, 6000), ('INM-EL5', 370622, 370602, 4800, 4800) ON CONFLICT DO NOTHING;
+-- INM-EL4's depreciation is split 60/40 between administration and production.
+INSERT INTO tbmaestroelementoamortizanalitica (idlineaanalitica, idelemento, idcentrogestion, idcentrocoste, porcentaje) VALUES
+    (370402, 'INM-EL4', 'CG01', 'ADMMADGEN', 60), (370403, 'INM-EL4', 'CG01', 'PRDBCNGEN', 40) ON CONFLICT DO NOTHING;
