@@ -97,6 +97,21 @@
         CollectionAssert.AreEquivalent({"572000002", "768000000"}, escritos.AsEnumerable.Select(Function(r) CStr(r("IDCContable"))).ToArray)
     End Sub
 
+    ' The budgets by account (MPRC) of the year DIA24: the purchases' account shows its budget by month,
+    ' its two cost centres' 100 and 50 of month 1 added up and 200 in month 2.
+    <Test()> Public Sub LosPresupuestosPorCuentaMuestranLosImportesDelEjercicioPorMes()
+        Dim form As Form = Pantallas.Abrir("MPRC")
+        Dim caja As Cyrinex.Expertis.Engine.UI.AdvSearch = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "FwiEjercicio")
+        caja.Text = Ejercicio
+        ' The year typed and Enter pressed in its box.
+        Pantallas.SinMensajes(Sub() GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(caja, New Object() {New KeyEventArgs(Keys.Enter)}))
+        Dim grid As Janus.Windows.GridEX.GridEX = Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(form, "Grid")
+        Assert.IsNotNull(grid.DataSource)
+        Dim compras As DataRow = CType(grid.DataSource, DataTable).Select("IDCContable = '600000001'")(0)
+        Assert.AreEqual(150, CDbl(compras("1")), 0.001)
+        Assert.AreEqual(200, CDbl(compras("2")), 0.001)
+    End Sub
+
     ' The predefined purchase (250 to 600, 250 from 572) simulated on 2024-02-10 and posted from the
     ' simulation (Aceptar): a new balanced entry of the year with both lines.
     <Test()> Public Sub ElAsientoPredefinidoSeSimulaYSeContabiliza()

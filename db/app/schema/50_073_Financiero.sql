@@ -232,7 +232,7 @@ CREATE TABLE IF NOT EXISTS "tbPresupuestoAnaliticoCont" (
     "IDCentroCoste" varchar(25),
     "IDCentroGestion" varchar(10),
     "IDPeriodo" integer,
-    "TipoPresupuesto" integer DEFAULT 0,
+    "TipoPresup" integer DEFAULT 0,
     "ImporteA" double precision DEFAULT 0,
     "ImporteB" double precision DEFAULT 0,
     "FechaCreacionAudi" timestamp,

@@ -33,3 +33,11 @@ INSERT INTO tbmaestroasientopredeterlinea (idlinea, idtipoasiento, idccontable, 
 VALUES (230101, 'DIACOMP', '600000001', 'Compra al contado', 250, 0),
        (230102, 'DIACOMP', '572000001', 'Compra al contado', 0, 250)
 ON CONFLICT DO NOTHING;
+-- The purchases' budget of DIA24 (MPRC): 100 and 200 in months 1 and 2 for the administration's
+-- cost centre, 50 in month 1 for production's, all of the management centre CG01.
+INSERT INTO tbpresupuestoanaliticocont (idpresupuesto, idejercicio, idccontable, idcentrocoste, idcentrogestion, idperiodo,
+                                        tipopresup, importea, importeb)
+VALUES (230201, 'DIA24', '600000001', 'ADMMADGEN', 'CG01', 1, 0, 100, 100),
+       (230202, 'DIA24', '600000001', 'ADMMADGEN', 'CG01', 2, 0, 200, 200),
+       (230203, 'DIA24', '600000001', 'PRDBCNGEN', 'CG01', 1, 0, 50, 50)
+ON CONFLICT DO NOTHING;
