@@ -112,6 +112,28 @@
         Assert.AreEqual(200, CDbl(compras("2")), 0.001)
     End Sub
 
+    ' The budget of a cost centre (MCENPR's "Presupuesto" on the administration's centre opens
+    ' frmPresupuestoCentro as AbrirPresupuesto does): the purchases' account with its 100 and 200 of
+    ' months 1 and 2 and their total, production's 50 left out.
+    <Test()> Public Sub ElPresupuestoDeUnCentroMuestraSusCuentasPorMes()
+        Dim frm As New Cyrinex.Expertis.Application.ERP.DiarioContable.frmPresupuestoCentro
+        frm.IDCentro = "ADMMADGEN"
+        frm.DescCentro = "Administración Madrid"
+        frm.Ejercicio = Ejercicio
+        frm.DescEjercicio = "Diario 2024"
+        Try
+            Pantallas.SinMensajes(Sub() frm.Show())
+            Dim filas As DataTable = CType(Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(frm, "jngPresupuesto").DataSource, DataTable)
+            Assert.AreEqual(1, filas.Rows.Count)
+            Assert.AreEqual("600000001", filas.Rows(0)("IDCContable"))
+            Assert.AreEqual(100, CDbl(filas.Rows(0)("1")), 0.001)
+            Assert.AreEqual(200, CDbl(filas.Rows(0)("2")), 0.001)
+            Assert.AreEqual(300, CDbl(filas.Rows(0)("Presupuesto")), 0.001)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
     ' The predefined purchase (250 to 600, 250 from 572) simulated on 2024-02-10 and posted from the
     ' simulation (Aceptar): a new balanced entry of the year with both lines.
     <Test()> Public Sub ElAsientoPredefinidoSeSimulaYSeContabiliza()

@@ -1,0 +1,12 @@
+-- 073 Financiero: the budgets (tbPresupuestoAnaliticoCont) as PresupuestoAnaliticoCont reads them by
+-- cost centre (its accounts and groupings, frmPresupuestoCentro): each amount with its period as
+-- IDMesCierre and the descriptions of its account, grouping and centres.
+CREATE OR REPLACE VIEW "vMntoPresupuestoContCentroCoste" AS
+SELECT p."IDPresupuesto", p."IDEjercicio", p."IDCContable", c."DescCContable", p."IDAgrupacion", a."DescAgrupacion",
+       p."IDCentroCoste", cc."DescCentroCoste", p."IDCentroGestion", cg."DescCentroGestion",
+       p."IDPeriodo" AS "IDMesCierre", p."ImporteA", p."ImporteB", p."TipoPresup"
+  FROM "tbPresupuestoAnaliticoCont" p
+  LEFT JOIN "tbPlanContable" c ON c."IDEjercicio" = p."IDEjercicio" AND c."IDCContable" = p."IDCContable"
+  LEFT JOIN "tbMaestroAgrupacion" a ON a."IDAgrupacion" = p."IDAgrupacion"
+  LEFT JOIN "tbMaestroCentroCosteAnalitica" cc ON cc."IDCentroCoste" = p."IDCentroCoste"
+  LEFT JOIN "tbMaestroCentroGestion" cg ON cg."IDCentroGestion" = p."IDCentroGestion";
