@@ -134,6 +134,39 @@
         End Try
     End Sub
 
+    ' The journal's "Ver Orden Fabricación" on a line of a product's entry (IDTipoApunte 24) whose
+    ' document is the movement line of OF045-0001's report (230302): MORDFABR opens on that order.
+    <Test()> Public Sub VerOrdenFabricacionAbreLaOrdenDelMovimientoDelApunte()
+        Dim bo As New DiarioContable
+        Dim asiento As DataTable = bo.AddNew()
+        For Each lado As String In {"D", "H"}
+            Dim r As DataRow = asiento.NewRow()
+            r("IDApunte") = -(asiento.Rows.Count + 1)
+            r("IDEjercicio") = Ejercicio : r("NAsiento") = 777 : r("FechaApunte") = #3/5/2024#
+            r("IDTipoApunte") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumDiarioTipoApunte.DiarioTipoApunteEntradaConProducto)
+            r("IDDocumento") = 230302
+            r("IDCContable") = If(lado = "D", "600000001", "572000001")
+            r("DescApunte") = "Producto terminado OF045-0001" : r("DH") = lado
+            r("ImpDebeA") = If(lado = "D", 80, 0) : r("ImpHaberA") = If(lado = "H", 80, 0)
+            r("ImpDebeB") = r("ImpDebeA") : r("ImpHaberB") = r("ImpHaberA")
+            r("ImpApunteA") = If(lado = "D", 80, -80) : r("ImpApunteB") = r("ImpApunteA")
+            asiento.Rows.Add(r)
+        Next
+        bo.Update(asiento)
+        Try
+            Dim ht As New Hashtable
+            ht("Ejercicio") = Ejercicio
+            Dim form As CIMnto = Nothing
+            Pantallas.SinMensajes(Sub() form = CType(ExpertisApp.OpenForm("CIDIARIO", Nothing, ht, Nothing), CIMnto))
+            form.Grid.Row = Pantallas.Fila(form.Grid, "IDDocumento", "230302")
+            Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(form.Grid, "Ver Orden Fabricación").Invoke())
+            Dim orden As SimpleMnto = Pantallas.Abierto(Of SimpleMnto)("MORDFABR")
+            Assert.AreEqual("OF045-0001", orden.CurrentRow("NOrden"))
+        Finally
+            BorrarAsiento(777)
+        End Try
+    End Sub
+
     ' The predefined purchase (250 to 600, 250 from 572) simulated on 2024-02-10 and posted from the
     ' simulation (Aceptar): a new balanced entry of the year with both lines.
     <Test()> Public Sub ElAsientoPredefinidoSeSimulaYSeContabiliza()

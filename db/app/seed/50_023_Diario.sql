@@ -41,3 +41,9 @@ VALUES (230201, 'DIA24', '600000001', 'ADMMADGEN', 'CG01', 1, 0, 100, 100),
        (230202, 'DIA24', '600000001', 'ADMMADGEN', 'CG01', 2, 0, 200, 200),
        (230203, 'DIA24', '600000001', 'PRDBCNGEN', 'CG01', 1, 0, 50, 50)
 ON CONFLICT DO NOTHING;
+-- The 5 tables of OF045-0001's first report (990454) put into stock by the movement line 230302,
+-- which a product's entry in the journal names (IDDocumento).
+INSERT INTO tbofcontrolestructura (idofcontrolestructura, idofcontrol, idcomponente, idalmacen, qmovimiento, idmovimiento,
+                                   idlineamovimiento)
+VALUES (230301, 990454, 'P045-MESA', 'A4ALM', 5, 230303, 230302)
+ON CONFLICT DO NOTHING;
