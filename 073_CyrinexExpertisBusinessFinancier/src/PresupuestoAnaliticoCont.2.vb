@@ -64,9 +64,9 @@ Partial Public Class PresupuestoAnaliticoCont
 
         With tbPresupuestosDetalle.Columns
             .Add("IDEjercicio", GetType(String))
-            ' Cost-centre budgets have no account columns and plan budgets have no grouping
+            ' Grouping budgets have no account columns and plan budgets have no grouping
             ' columns, so only the matching columns may be written for each type.
-            If (data.TipoPresupuesto <> enumTipoPresup.CentroCoste) Then
+            If (data.TipoPresupuesto <> enumTipoPresup.Agrupacion) Then
                 .Add("IdCContable", GetType(String))
                 .Add("DescCContable", GetType(String))
             End If
@@ -141,7 +141,7 @@ Partial Public Class PresupuestoAnaliticoCont
                 data.Filtro.Add(New IsNullFilterItem("IDCentroCoste", False))
                 data.Filtro.Add(New IsNullFilterItem("IDCentroGestion", False))
 
-            Case enumTipoPresup.CentroCoste
+            Case enumTipoPresup.Agrupacion
                 strTabla = "vMntoPresupuestoContAgrupacion"
                 strCampos = "IDEjercicio,IDAgrupacion,IDCentroCoste,IDCentroGestion"
                 data.Filtro.Add(New IsNullFilterItem("IDCentroCoste", False))
@@ -173,7 +173,7 @@ Partial Public Class PresupuestoAnaliticoCont
                                     IDAgrupacion <> r("IDAgrupacion") & String.Empty OrElse _
                                     IDCentroCoste <> r("IdCentroCoste") & String.Empty OrElse _
                                     IdCentroGestion <> r("IdCentroGestion") & String.Empty, True, False)
-                    Case enumTipoPresup.CentroCoste
+                    Case enumTipoPresup.Agrupacion
                         bCorrecto = IIf(IDAgrupacion <> r("IDAgrupacion") & String.Empty OrElse _
                                     IDCentroCoste <> r("IdCentroCoste") & String.Empty OrElse _
                                     IdCentroGestion <> r("IdCentroGestion") & String.Empty, True, False)
@@ -194,7 +194,7 @@ Partial Public Class PresupuestoAnaliticoCont
                             dr("IDCContable") = r("IDCContable")
                             dr("DescCContable") = r("DescCContable")
 
-                        Case enumTipoPresup.CentroCoste
+                        Case enumTipoPresup.Agrupacion
                             dr("IDAgrupacion") = r("IDAgrupacion")
                             dr("DescAgrupacion") = r("DescAgrupacion")
                     End Select
@@ -235,7 +235,7 @@ Partial Public Class PresupuestoAnaliticoCont
                             ' Only the key parts compared for this type are remembered; the
                             ' rest stay empty.
                             IDCContable = r("IDCContable") & String.Empty
-                        Case enumTipoPresup.CentroCoste
+                        Case enumTipoPresup.Agrupacion
                             IDAgrupacion = r("IDAgrupacion") & String.Empty
                         Case enumTipoPresup.CentroCosteYAgrupacion
                             IDCContable = r("IDCContable") & String.Empty

@@ -134,6 +134,21 @@
         End Try
     End Sub
 
+    ' The budget of a grouping (MAGRPR's "Presupuesto" on the general expenses: frmPresupuestoAgrupacion
+    ' loads its grid as frmPresupuestoBase.LoadGrid does): its 400 of month 3 for production's centre.
+    <Test()> Public Sub ElPresupuestoDeUnaAgrupacionDaSusCentrosPorMes()
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEjercicio", Ejercicio))
+        f.Add(New StringFilterItem("IDAgrupacion", FilterOperator.Equal, "DIAGG"))
+        Dim datos As New PresupuestoAnaliticoCont.DataGetPresupuestos(Ejercicio, Cyrinex.Expertis.Business.BusinessEnum.enumTipoPresup.Agrupacion, f)
+        Dim filas As DataTable = ExpertisApp.ExecuteTask(Of PresupuestoAnaliticoCont.DataGetPresupuestos, DataTable)(AddressOf PresupuestoAnaliticoCont.ObtenerDataSourceDetallePresupuestos, datos)
+        Assert.AreEqual(1, filas.Rows.Count)
+        Assert.AreEqual("PRDBCNGEN", filas.Rows(0)("IDCentroCoste"))
+        Assert.AreEqual("Gastos generales Diario", filas.Rows(0)("DescAgrupacion"))
+        Assert.AreEqual(400, CDbl(filas.Rows(0)("3")), 0.001)
+        Assert.AreEqual(400, CDbl(filas.Rows(0)("Presupuesto")), 0.001)
+    End Sub
+
     ' The journal's "Ver Orden Fabricación" on a line of a product's entry (IDTipoApunte 24) whose
     ' document is the movement line of OF045-0001's report (230302): MORDFABR opens on that order.
     <Test()> Public Sub VerOrdenFabricacionAbreLaOrdenDelMovimientoDelApunte()

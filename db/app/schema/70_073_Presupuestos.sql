@@ -10,3 +10,7 @@ SELECT p."IDPresupuesto", p."IDEjercicio", p."IDCContable", c."DescCContable", p
   LEFT JOIN "tbMaestroAgrupacion" a ON a."IDAgrupacion" = p."IDAgrupacion"
   LEFT JOIN "tbMaestroCentroCosteAnalitica" cc ON cc."IDCentroCoste" = p."IDCentroCoste"
   LEFT JOIN "tbMaestroCentroGestion" cg ON cg."IDCentroGestion" = p."IDCentroGestion";
+
+-- ... and by grouping (frmPresupuestoAgrupacion): the amounts of a grouping.
+CREATE OR REPLACE VIEW "vMntoPresupuestoContAgrupacion" AS
+SELECT * FROM "vMntoPresupuestoContCentroCoste" WHERE "IDAgrupacion" IS NOT NULL;

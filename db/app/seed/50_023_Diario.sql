@@ -41,6 +41,13 @@ VALUES (230201, 'DIA24', '600000001', 'ADMMADGEN', 'CG01', 1, 0, 100, 100),
        (230202, 'DIA24', '600000001', 'ADMMADGEN', 'CG01', 2, 0, 200, 200),
        (230203, 'DIA24', '600000001', 'PRDBCNGEN', 'CG01', 1, 0, 50, 50)
 ON CONFLICT DO NOTHING;
+-- ... and the general expenses' grouping (MAGRPR): 400 in month 3 for production's cost centre.
+INSERT INTO tbmaestroagrupacion (idagrupacion, descagrupacion) VALUES ('DIAGG', 'Gastos generales Diario')
+ON CONFLICT DO NOTHING;
+INSERT INTO tbpresupuestoanaliticocont (idpresupuesto, idejercicio, idagrupacion, idcentrocoste, idcentrogestion, idperiodo,
+                                        tipopresup, importea, importeb)
+VALUES (230204, 'DIA24', 'DIAGG', 'PRDBCNGEN', 'CG01', 3, 2, 400, 400)
+ON CONFLICT DO NOTHING;
 -- The 5 tables of OF045-0001's first report (990454) put into stock by the movement line 230302,
 -- which a product's entry in the journal names (IDDocumento).
 INSERT INTO tbofcontrolestructura (idofcontrolestructura, idofcontrol, idcomponente, idalmacen, qmovimiento, idmovimiento,
