@@ -386,22 +386,22 @@ Partial Public Class CIDiarioContBase
             ' Moneda "A" filters on ImpApunteA and any other value on ImpApunteB. Bounds compare
             ' absolute values, so with a lower bound of 100 both -150 and 150 pass.
             If fwiMoneda.Value = "A" Then
-                ' A bound of zero is treated as no bound. ComprobarFiltros also ignores zero
-                ' amounts.
-                If fwiImpApunteDesde.Value <> 0 Then
+                ' A bound of zero, or an empty box, is treated as no bound. ComprobarFiltros also
+                ' ignores zero amounts.
+                If Nz(fwiImpApunteDesde.Value, 0) <> 0 Then
                     objFilter.Add("abs(ImpApunteA)", FilterOperator.GreaterThanOrEqual, fwiImpApunteDesde.Value, FilterType.Numeric)
                 End If
-                If fwiImpApunteHasta.Value <> 0 Then
+                If Nz(fwiImpApunteHasta.Value, 0) <> 0 Then
                     objFilter.Add("abs(ImpApunteA)", FilterOperator.LessThanOrEqual, fwiImpApunteHasta.Value, FilterType.Numeric)
                 End If
                 If ChkNoMostrarValorCero.Checked Then
                     objFilter.Add("abs(ImpApunteA)", FilterOperator.Distinct, 0, FilterType.Numeric)
                 End If
             Else
-                If fwiImpApunteDesde.Value <> 0 Then
+                If Nz(fwiImpApunteDesde.Value, 0) <> 0 Then
                     objFilter.Add("abs(ImpApunteB)", FilterOperator.GreaterThanOrEqual, fwiImpApunteDesde.Value, FilterType.Numeric)
                 End If
-                If fwiImpApunteHasta.Value <> 0 Then
+                If Nz(fwiImpApunteHasta.Value, 0) <> 0 Then
                     objFilter.Add("abs(ImpApunteB)", FilterOperator.LessThanOrEqual, fwiImpApunteHasta.Value, FilterType.Numeric)
                 End If
                 If ChkNoMostrarValorCero.Checked Then

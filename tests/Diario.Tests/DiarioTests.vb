@@ -173,6 +173,7 @@
             ht("Ejercicio") = Ejercicio
             Dim form As CIMnto = Nothing
             Pantallas.SinMensajes(Sub() form = CType(ExpertisApp.OpenForm("CIDIARIO", Nothing, ht, Nothing), CIMnto))
+            Pantallas.SinMensajes(Sub() form.Execute())
             form.Grid.Row = Pantallas.Fila(form.Grid, "IDDocumento", "230302")
             Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(form.Grid, "Ver Orden Fabricación").Invoke())
             Dim orden As SimpleMnto = Pantallas.Abierto(Of SimpleMnto)("MORDFABR")
