@@ -159,6 +159,28 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' "Ver detalle" ticked on the ledger, the entry under the cursor opens in the detail panel
+    ''' (vBdgCtrlSilicieAsientoDetalle): its establishment and internal number, editable while not sent.
+    ''' </summary>
+    <Test()> Public Sub LibroMuestraElDetalleDelAsiento()
+        Dim form As CIMnto = Nothing
+        Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("BDGSILASIENTO"), CIMnto))
+        Try
+            Pantallas.Responder(Sub() form.Execute())
+            form.Grid.Row = Pantallas.Fila(form.Grid, "NumRefInterno", "0000000002")
+            Application.DoEvents()
+            Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "chkVerDetalle").Checked = True)
+            Dim detalle As Control = Pantallas.Campo(Of Control)(form, "AsientoDetalle")
+            Dim fila As DataRow = DirectCast(form.Grid.DataSource, DataTable).Select("NumRefInterno = '0000000002'")(0)
+            Assert.AreEqual("0000000002", Pantallas.Campo(Of Control)(detalle, "txtNumeroReferenciaInterno").Text)
+            Assert.AreEqual(CStr(fila("SYNOLOREs")), Pantallas.Campo(Of Control)(detalle, "txtSynolorEstablecimiento").Text)
+            Assert.IsTrue(Pantallas.Campo(Of Control)(detalle, "pnlMain").Enabled)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>The query of entries at the agency opens with the company's NIF and the establishment's SYNOLOR chosen.</summary>
     <Test()> Public Sub ConsultaDeAsientosAbreConElEstablecimiento()
         Dim form As Form = Pantallas.Abrir("BDGSILCONSASI")
