@@ -190,6 +190,44 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The valve's plan line checking the diameter (the characteristic CALDIAM given to it on the grid and saved):
+    ''' "Variables" opens the line's variables, which it takes from the characteristic's on first opening
+    ''' (vCTLCalidadPautaVariable): the measured diameter, with its description.
+    ''' </summary>
+    <Test()> Public Sub PautaDeRecepcionAbreLasVariablesDeSuCaracteristica()
+        Dim bo As New PautaCalidad
+        Dim form As CIMntoBase = DirectCast(Abrir("CCPAUTAREC"), CIMntoBase)
+        Try
+            Control(Of AdvSearch)(form, "AdvArticulo").Text = "CAL-VALV"
+            form.Execute()
+            Application.DoEvents()
+            Dim grid As Grid = Control(Of Grid)(form, "GridPauta")
+            DirectCast(grid.DataSource, DataTable).Select("IDPauta = 901")(0)("IDCaracteristica") = "CALDIAM"
+            form.UpdateData()
+            grid.Row = Campo(grid, "IDPauta").IndexOf("901")
+            Dim variables As DataTable = Nothing
+            Contestador.Stop()
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.AccionDeRejilla(grid, "Variables").Invoke(),
+                Function(f As Form, texto As String)
+                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.Calidad.frmPautaVariable Then variables = Pantallas.Datos(Pantallas.Control(Of Grid)(f, "GridEnsayo")).Copy()
+                    Return DialogResult.Cancel
+                End Function)
+            Assert.IsNotNull(variables, String.Join(" | ", textos))
+            CollectionAssert.AreEqual(New String() {"DIAM1"}, variables.AsEnumerable().Select(Function(r) CStr(r("IDVariable"))).ToArray())
+            Assert.AreEqual("Diámetro medido", CStr(variables.Rows(0)("DescVariable")))
+        Finally
+            Contestador.Start()
+            ShellSession.CloseForms()
+            Dim dt As DataTable = bo.SelOnPrimaryKey(901)
+            dt.Rows(0)("IDCaracteristica") = DBNull.Value
+            bo.Update(dt)
+            Using TestSession.EnterCall()
+                AdminData.Execute("DELETE FROM tbPautaCalidadVariable WHERE IDPauta = 901", ExecuteCommand.ExecuteNonQuery)
+            End Using
+        End Try
+    End Sub
+
     ' The queries: each lists its seeded rows.
     <TestCase("CIINCPROV", "IDIncidencia", "INC000900")>
     <TestCase("CIRECHPROV", "IDIncidencia", "INC000900")>
