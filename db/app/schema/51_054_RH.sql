@@ -607,9 +607,15 @@ CREATE OR REPLACE VIEW "vRHEvalFactorEmpresa" AS
     SELECT t.*
       FROM "tbRHEvalFactorEmpresa" t;
 
+-- An evaluation's lines with their value, its order and mark (Factor), and its factor's type's
+-- grouping (the tab of MntoEvaluaciones that shows it), type and factor.
 CREATE OR REPLACE VIEW "vRHEvalOperarioLinea" AS
-    SELECT t.*
-      FROM "tbRHEvalOperarioLinea" t;
+    SELECT t.*, v."DescValor", v."Factor", v."Orden" AS "OrdenValor", tf."IDEvalAgrup",
+           tf."DescTipoFactor" AS "Agrupacion1", f."DescFactor" AS "Agrupacion2"
+      FROM "tbRHEvalOperarioLinea" t
+      LEFT JOIN "tbRHEvalValor" v ON v."IDValor" = t."IDValor"
+      LEFT JOIN "tbRHEvalFactor" f ON f."IDFactor" = v."IDFactor"
+      LEFT JOIN "tbRHEvalTipoFactor" tf ON tf."IDTipoFactor" = f."IDTipoFactor";
 
 CREATE OR REPLACE VIEW "vRHEvalTipoFactor" AS
     SELECT t.*
