@@ -64,6 +64,40 @@
         Assert.IsFalse(CBool(New RHOperarioIT().SelOnPrimaryKey(it).Rows(0)("Abierta")))
     End Sub
 
+    ''' <summary>
+    ''' Ending a leave of absence with the return to the company, where its substitute is on sick leave
+    ''' with a substitute of his own, warns that both substitutes' contracts are to end
+    ''' (vRHGetOperariosSustitutosDelSustitutoExcedencia).
+    ''' </summary>
+    <Test()> Public Sub AlVolverDeLaExcedenciaAvisaDeLosSustitutosDelSustituto()
+        Dim op As String = Trabajador(), sustituto As String = Trabajador(), segundo As String = Trabajador()
+        Dim c As Integer = Contrato(op, #1/8/2024#)
+        Modificar(New RHOperarioContrato(), c, "IDEstado", "EXC", "FechaBaja", #5/31/2024#, "IDTipoBaja", "EXC", "IDCausaBaja", "EXCV")
+        Dim info As RHOperarioExcedencia.ADDExcedenciaInfo = Tarea(Of RHOperarioExcedencia.ADDExcedenciaInfo, RHOperarioExcedencia.ADDExcedenciaInfo)( _
+            AddressOf RHOperarioExcedencia.ADDExcedencia, New RHOperarioExcedencia.ADDExcedenciaInfo(op, #6/1/2024#, "VOL"))
+        Contrato(sustituto, #6/1/2024#, "Sustitucion", True, "IDSustitucion", "EXC", "IDOperarioSustituye", op)
+        Baja(sustituto, #7/1/2024#)
+        Contrato(segundo, #7/2/2024#, "Sustitucion", True, "IDSustitucion", "IT", "IDOperarioSustituye", sustituto)
+        Assert.AreEqual(sustituto, New RHOperarioExcedencia().SelOnPrimaryKey(info.IDOpExcedencia).Rows(0)("IDOperarioSustituto"))
+
+        Dim form As SimpleMnto = AbrirEn("RHEXCEDENCIA", info.IDOpExcedencia)
+        Dim textos As List(Of String) = Pantallas.Responder(Sub()
+                                                                Dim fin As System.Windows.Forms.Control = Pantallas.Control(Of System.Windows.Forms.Control)(form, "cbxFechaFinReal")
+                                                                ' The date typed in the box, left (the question of the return), then in the record.
+                                                                CallByName(fin, "BindableValue", CallType.Let, #11/30/2024#)
+                                                                Pantallas.Salir(fin)
+                                                                form.CurrentRow("FechaFinReal") = #11/30/2024#
+                                                                Pantallas.Comando(form, "Ok")
+                                                            End Sub, DialogResult.Yes)
+
+        Dim aviso As String = textos.FirstOrDefault(Function(t) t IsNot Nothing AndAlso t.Contains("Al cerrar la Excedencia"))
+        Assert.IsNotNull(aviso, String.Join(" | ", textos))
+        StringAssert.Contains("los Contratos de los Operarios sustitutos siguientes", aviso)
+        StringAssert.Contains(sustituto & " - ", aviso)
+        StringAssert.Contains(segundo & " - ", aviso)
+        Assert.AreEqual("ALTA", FilaContrato(c)("IDEstado"), "back in the company")
+    End Sub
+
     ''' <summary>An employee's evaluation shows a tab for each grouping of the company (vRHEvalAgrup) with its values.</summary>
     <Test()> Public Sub LaEvaluacionTieneUnaPestañaPorAgrupacionDeLaEmpresa()
         Dim agrup As String = NuevoCodigo("G", 4), tipo As String = NuevoCodigo("TF"), factor As String = NuevoCodigo("F")

@@ -672,9 +672,15 @@ CREATE OR REPLACE VIEW "vfrmMntoOrganigramaOperariosPorOficio" AS
     SELECT t.*
       FROM "tbMaestroOperario" t;
 
+-- An employee's contracts as MntoExcedencia shows the leave's one: with its company's, kind's and
+-- state's descriptions, whether its state is one of a leave of absence, and its dates.
 CREATE OR REPLACE VIEW "vfrmRHContratacion" AS
-    SELECT t.*
-      FROM "tbRHOperarioContrato" t;
+    SELECT t.*, j0."DescEmpresa", j1."DescContratoSS", j2."DescEstado", j2."Excedencia",
+           t."FechaInicio" AS "FechaInicioContrato", t."FechaFin" AS "FechaFinContrato", t."FechaBaja" AS "FechaBajaContrato"
+      FROM "tbRHOperarioContrato" t
+      LEFT JOIN "tbRHEmpresa" j0 ON j0."IDEmpresa" = t."IDEmpresa"
+      LEFT JOIN "tbRHContratoSS" j1 ON j1."IDContratoSS" = t."IDContratoSS"
+      LEFT JOIN "tbRHEstadoContrato" j2 ON j2."IDEstado" = t."IDEstado";
 
 CREATE OR REPLACE VIEW "vfrmRHOperarioIT" AS
     SELECT t.*
