@@ -35,7 +35,9 @@ Partial Public Class BodegaMaestrosTests
             ' What the import does with the table read from the sheet.
             form.Grid.DataSource = form.GetType().GetMethod("TratarExcel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {hoja})
 
-            CollectionAssert.AreEqual(New String() {"Hay datos incorrectos."}, Pantallas.Responder(Sub() Invocar(form, "ChequearDatos")))
+            ' The check's progress window may still be up when the answers are read: the last one is the check's.
+            Dim chequeo As List(Of String) = Pantallas.Responder(Sub() Invocar(form, "ChequearDatos"))
+            Assert.AreEqual("Hay datos incorrectos.", chequeo(chequeo.Count - 1))
             Assert.IsFalse(CBool(hoja.Rows(0)("Error")))
             Assert.IsTrue(CBool(hoja.Rows(1)("Error")))
             Assert.AreEqual("El Trabajo 'XX005' no existe en la Obra de la Finca 'F005-2'.", hoja.Rows(1)("Mensaje"))

@@ -10,17 +10,20 @@ ALTER TABLE "tbCobro" ADD COLUMN IF NOT EXISTS "RecibidoEfecto" integer DEFAULT 
     ADD COLUMN IF NOT EXISTS "EstadoAnticipo" integer,
     ADD COLUMN IF NOT EXISTS "Liquidado" boolean DEFAULT false;
 
--- The collections to post, by IDDocumento (the IDs given) or by run (IDProcess, none here): each
--- due's amount in currency A (ImporteA) on its account (Cuenta), the VAT under the cash criterion
--- still to pass (ImpIvaARepercutirA) and whether its bill was received (RecibidoEfecto).
+-- The collections to post, by IDDocumento (the IDs given) or by run (IDProcess: those marked for it,
+-- as the rental deposits' posting marks them): each due's amount in currency A (ImporteA; Importe as
+-- the deposits' posting reads it) on its account (Cuenta), the VAT under the cash criterion still to
+-- pass (ImpIvaARepercutirA) and whether its bill was received (RecibidoEfecto).
 CREATE OR REPLACE VIEW "SimulacionContableCobro" AS
-SELECT CAST(NULL AS uuid) AS "IDProcess", c."IDCobro", c."IDCobro" AS "IDDocumento", c."NFactura" AS "NDocumento", c."NFactura",
+SELECT k."IdProcess" AS "IDProcess", c."IDCobro", c."IDCobro" AS "IDDocumento", c."NFactura" AS "NDocumento", c."NFactura",
        c."IDCliente", c."IDBancoPropio", coalesce(c."Contabilizado", 0) AS "Contabilizado", c."CContable" AS "Cuenta",
        CAST(NULL AS varchar(25)) AS "CuentaEfectos", coalesce(c."RecibidoEfecto", 0) AS "RecibidoEfecto",
        c."ImpVencimientoA" AS "ImporteA", c."ImpVencimientoB" AS "ImporteB", c."CambioB",
        coalesce(c."ARepercutirA", 0) AS "ImpIvaARepercutirA", CAST(NULL AS varchar(25)) AS "CuentaIvaPendiente",
-       c."FechaVencimiento"
-  FROM "tbCobro" c;
+       c."FechaVencimiento", c."FechaVencimiento" AS "Fecha", c."ImpVencimientoA" AS "Importe", c."ImpVencimientoA",
+       c."ImpVencimientoB", coalesce(c."ARepercutirA", 0) AS "ARepercutirA", false AS "ContabilidadEnVto", c."Situacion"
+  FROM "tbCobro" c
+  LEFT JOIN "xNumericCheck" k ON k."IdEnlace" = c."IDCobro";
 
 -- The payments to post, as the collections.
 CREATE OR REPLACE VIEW "SimulacionContablePago" AS
