@@ -1,8 +1,10 @@
 Imports Cyrinex.Expertis.Engine.UI
 Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
 
-' 019 ControlCaja, issue 68: the till's dialogs that read views no db file made: the stock and price
-' lists of an item (TPV "Almacenes").
+' 019 ControlCaja, issue 68: the till's and the sales control's dialogs that read views no db file
+' made: the stock and price lists of an item (TPV "Almacenes", TPVGV "Gestión Almacén"), a loyalty
+' card's points (TPVGV "Asignar Puntos") and a ticket's lines returned with its payments (TPV
+' "Devoluciones"); 086's cash management of the cash count by sales (TPVARQUEOV "Gestion Caja").
 <TestFixture()> Public Class Vistas019Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -19,7 +21,11 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
 
     ''' <summary>A dialog's own handler or step, run as its button or key runs it.</summary>
     Private Shared Sub Invocar(ByVal f As Object, ByVal metodo As String, ByVal ParamArray argumentos() As Object)
-        f.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(f, argumentos)
+        Try
+            f.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(f, argumentos)
+        Catch ex As Reflection.TargetInvocationException
+            Throw New Exception(ex.InnerException.ToString())
+        End Try
     End Sub
 
     ''' <summary>
@@ -49,6 +55,25 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Assert.AreEqual(10, precio, 0.0001)
         Dim linea As DataRow = DirectCast(Pantallas.Campo(Of Grid)(form, "GrdTPV").DataSource, DataTable).Select("IDArticulo = 'CAJ019-CAM'")(0)
         Assert.AreEqual("V002ALM", linea("IDAlmacen"))
+    End Sub
+
+    ''' <summary>The sales control's "Gestión Almacén" finds the T-shirt typed and lists its stock by store, 13 in all.</summary>
+    <Test()> Public Sub ControlDeVentasMuestraElStockDelArticuloTecleado()
+        Dim form As SimpleMnto = CajaEventosEvfTests.AbrirControlDeVentas()
+        Dim almacenes As List(Of String) = Nothing, stock As String = Nothing
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() Invocar(form, "BtnGestionAlmacen_Click", form, EventArgs.Empty),
+            Function(f As System.Windows.Forms.Form, texto As String)
+                If TypeOf f Is Caja.frmGestionAlmacen Then
+                    Pantallas.Control(Of System.Windows.Forms.Control)(f, "TxtCodigo").Text = "CAJ019-CAM"
+                    Invocar(f, "BtnBuscar_Click", f, EventArgs.Empty)
+                    almacenes = (From r As DataRow In Pantallas.Datos(Pantallas.Campo(Of Grid)(f, "GrdStock")).Rows Select CStr(r("IDAlmacen"))).ToList()
+                    stock = Pantallas.Control(Of System.Windows.Forms.Control)(f, "txtStockFisico").Text
+                End If
+                Return System.Windows.Forms.DialogResult.Cancel
+            End Function)
+        Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+        CollectionAssert.AreEquivalent({"V001ALM", "V002ALM"}, almacenes)
+        Assert.AreEqual(13, CDbl(stock))
     End Sub
 
 End Class
