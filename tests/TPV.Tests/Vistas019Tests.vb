@@ -76,4 +76,23 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Assert.AreEqual(13, CDbl(stock))
     End Sub
 
+    ''' <summary>The sale TK019-1, made with the shop's loyalty card, opens "Asignar Puntos" on the card's 150 points to spend.</summary>
+    <Test()> Public Sub ControlDeVentasOfreceLosPuntosDeLaTarjetaDeLaVenta()
+        Dim form As SimpleMnto = CajaEventosEvfTests.AbrirControlDeVentas()
+        form.NavigateToPrimaryKey(New Object() {190101})
+        System.Windows.Forms.Application.DoEvents()
+        Dim puntos As Object = Nothing, tarjeta As String = Nothing
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() Invocar(form, "btnAsigPuntos_Click", form, EventArgs.Empty),
+            Function(f As System.Windows.Forms.Form, texto As String)
+                If TypeOf f Is Caja.frmPuntosMarketing Then
+                    puntos = Pantallas.Campo(Of NumericTextBox)(f, "txtPuntosUtilizables").Value
+                    tarjeta = Pantallas.Control(Of System.Windows.Forms.Control)(f, "txtIDTarjeta").Text
+                End If
+                Return System.Windows.Forms.DialogResult.Cancel
+            End Function)
+        Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+        Assert.AreEqual("TF086-0001", tarjeta)
+        Assert.AreEqual(150, CDbl(puntos))
+    End Sub
+
 End Class
