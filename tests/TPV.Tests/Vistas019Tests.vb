@@ -4,7 +4,7 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
 ' 019 ControlCaja, issue 68: the till's and the sales control's dialogs that read views no db file
 ' made: the stock and price lists of an item (TPV "Almacenes", TPVGV "Gestión Almacén"), a loyalty
 ' card's points (TPVGV "Asignar Puntos") and a ticket's lines returned with its payments (TPV
-' "Devoluciones"); 086's cash management of the cash count by sales (TPVARQUEOV "Gestion Caja").
+' "Devoluciones").
 <TestFixture()> Public Class Vistas019Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -93,6 +93,37 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
         Assert.AreEqual("TF086-0001", tarjeta)
         Assert.AreEqual(150, CDbl(puntos))
+    End Sub
+
+    ''' <summary>
+    ''' "Devoluciones" at the till on the ticket TK019-1: its T-shirts' line is offered and, ticked and
+    ''' accepted, comes back to the sale as 2 returned, the ticket's cash payment kept for the refund.
+    ''' </summary>
+    <Test()> Public Sub CajaDevuelveLaLineaDelTicketConSuFormaDePago()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")
+        Dim ofrecidas As List(Of String) = Nothing
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Control(Of System.Windows.Forms.Button)(form, "BtnDevoluciones").PerformClick(),
+            Function(f As System.Windows.Forms.Form, texto As String)
+                If TypeOf f Is Caja.frmDevolucionTPV Then
+                    Pantallas.Control(Of System.Windows.Forms.Control)(f, "TxtTicket").Text = "TK019-1"
+                    Invocar(f, "CargarDevolucion")
+                    Dim grid As Grid = Pantallas.Campo(Of Grid)(f, "GrdArticulos")
+                    ofrecidas = Pantallas.Columna(grid, "IDLineaAlbaran")
+                    Dim lineas As DataTable = DirectCast(grid.DataSource, DataTable)
+                    lineas.Rows(0)("Check") = True
+                    Invocar(f, "CheckSaveData")
+                    Return f.DialogResult
+                End If
+                Return System.Windows.Forms.DialogResult.OK
+            End Function)
+        Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+        CollectionAssert.AreEqual({"190102"}, ofrecidas)
+        Dim linea As DataRow = DirectCast(Pantallas.Campo(Of Grid)(form, "GrdTPV").DataSource, DataTable).Select("IDArticulo = 'CAJ019-CAM'")(0)
+        Assert.AreEqual(-2, CDbl(linea("QServida")))
+        Assert.AreEqual(190102, CInt(linea("IDLineaAlbaranDevolucion")))
+        Dim pagos As DataTable = Pantallas.Campo(Of Caja.DataTPV)(form, "MyDataTPV").MFormasPagoDevolTPV
+        Assert.AreEqual("EF086", pagos.Rows(0)("IDFormaPago"))
+        Assert.IsTrue(CBool(pagos.Rows(0)("Efectivo")))
     End Sub
 
 End Class

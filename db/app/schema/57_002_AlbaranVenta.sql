@@ -97,6 +97,11 @@ CREATE OR REPLACE VIEW "frmMntoAlbaranVenta" AS
 -- permanent inventory).
 ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "IdLineaAlbaranAbono" integer;
 
+-- The till's retail price and amount of a line (019), which a return at the till copies from the
+-- line it returns (GestionArticuloTPV.DevolucionArticuloAgrupador reads it through this view).
+ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "PVP" double precision DEFAULT 0;
+ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "ImportePVP" double precision DEFAULT 0;
+
 -- The note's lines: their article's lot and serial management, the lots they go out in, the project
 -- and work they serve, and the state of their invoicing (estado).
 CREATE OR REPLACE VIEW "VFrmMntoAlbaranVentaLinea" AS

@@ -1,7 +1,8 @@
 -- 019 ControlCaja (the till): the views its screens read that no other file declares.
--- The price lists the till offers, each with whether it is current today (MntoTPV.LoadTarifas).
+-- The price lists the till offers, each with whether it is current today (MntoTPV.LoadTarifas) and
+-- whether its prices include VAT (TarifaPVP: a sale at such a list is a ticket, cboTarifa_ValueChanged).
 CREATE VIEW "vfrmMntoTarifaTPV" AS
-    SELECT t."IDTarifa", t."DescTarifa", t."IDMoneda", t."FechaDesde", t."FechaHasta",
+    SELECT t."IDTarifa", t."DescTarifa", t."IDMoneda", t."FechaDesde", t."FechaHasta", t."TarifaPVP",
            CASE WHEN (t."FechaDesde" IS NULL OR t."FechaDesde" <= now())
                  AND (t."FechaHasta" IS NULL OR t."FechaHasta" >= date_trunc('day', now())) THEN 1 ELSE 0 END AS "Vigente"
       FROM "tbMaestroTarifa" t;

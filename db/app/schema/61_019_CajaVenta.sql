@@ -29,6 +29,8 @@ ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "PVP" double precisio
 ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "ImportePVP" double precision DEFAULT 0;
 ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "PuntosUtilizados" double precision DEFAULT 0;
 ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "QPedida" double precision DEFAULT 0;
+-- A line the till adds as a return keeps the ticket line it returns (frmDevolucionTPV).
+ALTER TABLE "tbAlbaranVentaLinea" ADD COLUMN IF NOT EXISTS "IDLineaAlbaranDevolucion" integer;
 
 -- The ticket's lines with what the till's lot check reads (MntoTPV.ComprobarLoteArticulo): whether
 -- the line's article is managed by lots and how many lots the line has been given.
