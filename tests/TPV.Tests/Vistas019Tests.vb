@@ -4,7 +4,7 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
 ' 019 ControlCaja, issue 68: the till's and the sales control's dialogs that read views no db file
 ' made: the stock and price lists of an item (TPV "Almacenes", TPVGV "Gestión Almacén"), a loyalty
 ' card's points (TPVGV "Asignar Puntos") and a ticket's lines returned with its payments (TPV
-' "Devoluciones").
+' "Devoluciones"); 086's cash management of the cash count by sales (TPVARQUEOV "Gestion Caja").
 <TestFixture()> Public Class Vistas019Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -124,6 +124,55 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Dim pagos As DataTable = Pantallas.Campo(Of Caja.DataTPV)(form, "MyDataTPV").MFormasPagoDevolTPV
         Assert.AreEqual("EF086", pagos.Rows(0)("IDFormaPago"))
         Assert.IsTrue(CBool(pagos.Rows(0)("Efectivo")))
+    End Sub
+
+    ''' <summary>
+    ''' 086's cash management from the cash count by sales (TPVARQUEOV "Gestion Caja") on yesterday's
+    ''' ticket TK019-3 (58,30 in cash, two lines): half of it reserved (29,15) takes the book's line of
+    ''' 22, which is left as a gift not to be invoiced, and the ticket's cash payment is made again.
+    ''' </summary>
+    <Test()> Public Sub ArqueoPorVentasReservaLasLineasDeContadoQueCabenEnElPorcentaje()
+        Dim form As CIMntoBase = DirectCast(Pantallas.Abrir("TPVARQUEOV"), CIMntoBase)
+        Pantallas.Campo(Of AdvSearch)(form, "AdvCentroGestion").Value = "TPV086"
+        Pantallas.Campo(Of System.Windows.Forms.Control)(form, "CmbTPV").Text = "C019"
+        Pantallas.Campo(Of CalendarBox)(form, "ClbFechaAlbDesde").Value = Date.Today.AddDays(-1)
+        Pantallas.Campo(Of CalendarBox)(form, "ClbFechaAlbHasta").Value = Date.Today.AddDays(-1)
+        Dim tab As Janus.Windows.UI.Tab.UITab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITab)(form, "tbCtlArqueo")
+        tab.SelectedTab = tab.TabPages("tbVentasAlb")
+        Invocar(form, "tbCtlArqueo_Click", tab, EventArgs.Empty)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Dim ventas As Grid = Pantallas.Campo(Of Grid)(form, "GrdVentasAlb")
+        Assert.AreEqual("TK019-3", Pantallas.Datos(ventas).Rows(0)("NAlbaran"))
+        Dim total As Object = Nothing, asignado As Object = Nothing, fallo As String = Nothing
+        Dim textos As List(Of String) = Pantallas.Accion(form, "Gestion Caja",
+            Function(f As System.Windows.Forms.Form, texto As String)
+                If TypeOf f Is Caja.frmGestionCaja Then
+                    Try
+                        total = Pantallas.Campo(Of NumericTextBox)(f, "NtbTotalAlbaranContado").Value
+                        Pantallas.Campo(Of NumericTextBox)(f, "NtbPorcentaje").Value = 50
+                        Invocar(f, "NtbPorcentaje_Validating", f, New System.ComponentModel.CancelEventArgs())
+                        asignado = Pantallas.Campo(Of NumericTextBox)(f, "NtbImporteAsignado").Value
+                        Invocar(f, "BtnAceptar_Click", f, EventArgs.Empty)
+                    Catch ex As Exception
+                        fallo = ex.Message
+                        Return System.Windows.Forms.DialogResult.Cancel
+                    End Try
+                    Return f.DialogResult
+                End If
+                Return System.Windows.Forms.DialogResult.OK
+            End Function)
+        Assert.IsNull(fallo)
+        Assert.AreEqual(2, textos.Count, String.Join(" | ", textos))
+        Assert.AreEqual("Proceso Completado.", textos(1))
+        Assert.AreEqual(58.3, CDbl(total), 0.0001)
+        Assert.AreEqual(22, CDbl(asignado), 0.0001)
+        Dim libro As DataRow = New AlbaranVentaLinea().SelOnPrimaryKey(190403).Rows(0)
+        Assert.IsTrue(CBool(libro("Regalo")))
+        Assert.IsFalse(CBool(libro("Facturable")))
+        Assert.IsFalse(CBool(New AlbaranVentaLinea().SelOnPrimaryKey(190402).Rows(0)("Regalo")))
+        Dim pagos As DataTable = New Cyrinex.Expertis.Business.TPV.AlbaranVentaFormaPago().Filter(New NumberFilterItem("IDAlbaran", 190401))
+        Assert.AreEqual(1, pagos.Rows.Count)
+        Assert.AreEqual("EF086", pagos.Rows(0)("IDFormaPago"))
     End Sub
 
 End Class

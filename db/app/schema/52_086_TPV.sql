@@ -226,10 +226,14 @@ FROM "tbAlbaranVentaCabecera" c
 WHERE c."Ticket" = true AND c."IDTPV" IS NOT NULL
 GROUP BY c."IDTPV", c."IDCentroGestion", c."FechaAlbaran", c."IDCierre";
 
--- The till's sales and invoices a cash count marks (Arqueo).
+-- The till's sales and invoices a cash count marks (Arqueo). A sale shows its state (Estado: the
+-- tab's Facturado filter, the rows it colours), whether it is a ticket paid in the centre's cash
+-- method and its total as Importe (the cash management's total of cash tickets, frmGestionCaja).
 CREATE VIEW "vFrmTPVVentasAlbArqueo" AS
-SELECT c."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCentroGestion", c."IDTPV", c."IDCierre", c."Arqueo", c."ImpTotal"
+SELECT c."IDAlbaran", c."NAlbaran", c."FechaAlbaran", c."IDCentroGestion", c."IDTPV", c."IDCierre", c."Arqueo", c."ImpTotal",
+       c."Estado", c."Ticket", COALESCE(cg."PredContado", false) AS "PredContado", c."ImpTotal" AS "Importe"
 FROM "tbAlbaranVentaCabecera" c
+LEFT JOIN "tbCentroGestionFormaPago" cg ON cg."IDCentroGestion" = c."IDCentroGestion" AND cg."IDFormaPago" = c."IDFormaPago"
 WHERE c."IDTPV" IS NOT NULL;
 
 CREATE VIEW "vFrmTPVVentasFactArqueo" AS
