@@ -255,6 +255,48 @@
         Assert.AreEqual(0, dt.Select("Nivel > 1").AsEnumerable.Sum(Function(r) CDbl(r("SaldoA"))), 0.001)
     End Sub
 
+    ' The journal's "Balance Personalizado" on DIA24 with the seeded template DIABAL, accumulated by
+    ' months (the dialog's defaults): its first column, January, gives the bank's 1000 on the debit
+    ' line and the sales' 1000 on the credit line, in the report's lines.
+    <Test()> Public Sub ElBalancePersonalizadoAcumuladoDaLosSaldosDelMes()
+        Dim ht As New Hashtable
+        ht("Ejercicio") = Ejercicio
+        Dim form As FormBase = Nothing
+        Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("CIDIARIO", Nothing, ht, Nothing))
+        ' The balance's script is compiled against the program's assemblies by their file names, found
+        ' in the folder the Shell starts in (README: cd bin). The dialog is filled once and its
+        ' "Imprimir" clicked from its own message loop, so that the messages it may show are answered.
+        Dim carpeta As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Dim hecho As Boolean = False
+        Dim textos As List(Of String) = Nothing
+        Try
+            textos = Ayudas.Accion(form, "Balance Personalizado", Function(t As String) DialogResult.OK,
+                Sub(f)
+                    If hecho OrElse Not TypeOf f Is Cyrinex.Expertis.Application.ERP.DiarioContable.FrmBalancePreImpresion Then Return
+                    hecho = True
+                    Pantallas.Control(Of AdvSearch)(f, "advIDInforme").Text = "DIABAL"
+                    Pantallas.Control(Of AdvSearch)(f, "advPeriodoDesde").Text = "1"
+                    Pantallas.Control(Of AdvSearch)(f, "advPeriodoHasta").Text = "12"
+                    Pantallas.Campo(Of System.Windows.Forms.CheckBox)(f, "chkPreview").Checked = True
+                    ' Mono closes a modal dialog as soon as its OK button sets DialogResult, before the
+                    ' click runs; the dialog lets it close (mblnCerrar) as .NET would after the click.
+                    f.GetType().GetField("mblnCerrar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, True)
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(f, "cmbImprimir").PerformClick()
+                                                        If f.Visible Then f.DialogResult = DialogResult.Cancel
+                                                    End Sub))
+                End Sub)
+        Finally
+            Environment.CurrentDirectory = carpeta
+        End Try
+        CollectionAssert.IsEmpty(textos)
+        Dim datos As Object = Ayudas.Documento().Subreports("subDebe").Database.Tables(0).DataSource
+        Dim lineas As DataTable = If(TypeOf datos Is DataSet, DirectCast(datos, DataSet).Tables(0), DirectCast(datos, DataTable))
+        Assert.AreEqual(1000, CDbl(lineas.Select("Secuencia = 1")(0)("Saldo0")), 0.001)
+        Assert.AreEqual(1000, CDbl(lineas.Select("Secuencia = 2")(0)("Saldo0")), 0.001)
+    End Sub
+
     ' The result regularisation leaves the sales account at zero and takes its balance to 129.
     <Test()> Public Sub LaRegularizacionLlevaLosGrupos6y7AlResultado()
         Dim n As Integer = ExpertisApp.ExecuteTask(Of DiarioContable.DataAsientoRegularizacion, Integer)(AddressOf DiarioContable.AsientoRegularizacion,

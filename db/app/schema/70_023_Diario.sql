@@ -6,3 +6,7 @@ SELECT ce."IDLineaMovimiento", ce."IDMovimiento", c."IDOFControl", c."IDOrden", 
   FROM "tbOFControlEstructura" ce
   JOIN "tbOFControl" c ON c."IDOFControl" = ce."IDOFControl"
  WHERE ce."IDLineaMovimiento" IS NOT NULL;
+
+-- The analytic level of a cost centre, by which the custom balance's dialog (FrmBalancePreImpresion)
+-- fills its level ranges (the first level where none is given).
+ALTER TABLE "tbMaestroCentroCosteAnalitica" ADD COLUMN IF NOT EXISTS "NumNivel" integer DEFAULT 1;
