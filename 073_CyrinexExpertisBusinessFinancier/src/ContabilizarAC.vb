@@ -166,8 +166,8 @@ Partial Public Class PrcCrearAsientoAlbaranCompra
     Dim pcinfo As PlanContableInfo = infocache.GetEntity(data.Apte.IDEjercicio, data.Apte.IDCContable)
     If parametro.AnaliticaTipo = enumGestionAnalitica.Cuenta AndAlso Not pcinfo.Analitica Then Exit Sub
     Dim dr As EnumerableRowCollection(Of DataRow) = From c In data.Doc.dtAnalitica Where c("IDApunte") = data.IDApunte Select c
-    ' Rows are only added when the entry already has analytic rows in the document.
-    If dr Is Nothing OrElse dr.Count <= 0 Then Return
+    ' An entry that already has analytic rows in the document is left as it is.
+    If Not dr Is Nothing AndAlso dr.Count > 0 Then Return
     Dim f As New Filter
     f.Add(New NumberFilterItem("IDLineaAlbaran", CObj(data.Apte.IDDocumento)))
     f.Add(New StringFilterItem("IDCContable", data.Apte.IDCContable))

@@ -217,6 +217,51 @@
     End Sub
 
     ''' <summary>
+    ''' CICONTAAC "Contabilizar" with analytic accounting by management centre (CANALGEST) on the
+    ''' special line received from PRV073 (5 chairs at 10): Aceptar posts its goods split over the
+    ''' chairs' cost centres, 60% administration and 40% production; "Descontabilizar" takes it back.
+    ''' </summary>
+    <Test()> Public Sub CIContaACConAnaliticaRepartePorLosCentrosDeCosteDelArticulo()
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        Dim param As DataTable = p.SelOnPrimaryKey("CANALGEST")
+        Dim antes As Object = If(param.Rows.Count > 0, param.Rows(0)("Valor"), Nothing)
+        If param.Rows.Count = 0 Then
+            param = p.AddNew() : param.Rows.Add(param.NewRow()) : param.Rows(0)("IDParametro") = "CANALGEST"
+        End If
+        param.Rows(0)("Valor") = "1"
+        p.Update(param)
+        Try
+            Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAAC"), CIMnto)
+            Ayudas.Control(Of AdvSearch)(form, "AdvIdProveedor").Text = "PRV073"
+            Ayudas.SinMensajes(Sub() form.Execute())
+            Ayudas.Marcar(form, "IDLineaAlbaran", "9610022")
+            Dim asiento As DataTable = Nothing
+            Aceptar(Simular(form, "Contabilizar", asiento))
+
+            Dim f As New Filter
+            f.Add(New NumberFilterItem("IDDocumento", 9610022))
+            f.Add(New StringFilterItem("IDCContable", "300000073"))
+            Dim apunte As DataTable = New DataEngine().Filter("tbDiarioContable", f)
+            Assert.AreEqual(1, apunte.Rows.Count)
+            Dim reparto As DataRow() = New DataEngine().Filter("tbDiarioContableCentro", New NumberFilterItem("IDApunte", apunte.Rows(0)("IDApunte"))).Select("", "IDCentroCoste")
+            Assert.AreEqual(2, reparto.Length)
+            Assert.AreEqual("ADMMADGEN", reparto(0)("IDCentroCoste"))
+            Assert.AreEqual(30.0, CDbl(reparto(0)("ImporteA")), 0.001)
+            Assert.AreEqual("PRDBCNGEN", reparto(1)("IDCentroCoste"))
+            Assert.AreEqual(20.0, CDbl(reparto(1)("ImporteA")), 0.001)
+
+            Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Contabilizado))
+            Ayudas.SinMensajes(Sub() form.Execute())
+            Ayudas.Marcar(form, "IDLineaAlbaran", "9610022")
+            Dim filas As Integer
+            Assert.IsEmpty(Descontabilizar(form, "Descontabilizar", filas))
+            Assert.AreEqual(0, Apuntes(9610022, enumDiarioTipoApunte.AlbaranCompra))
+        Finally
+            If antes Is Nothing Then p.Delete(p.SelOnPrimaryKey("CANALGEST")) Else param.Rows(0)("Valor") = antes : p.Update(param)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' CICONTAMOVTOS "Contabilizar Movimientos" on the chair's positive adjustment (4 at 15) and output
     ''' (2 at 15): the goods coming in on the stock account of the article's family against the
     ''' variation of stocks (MovtoInput), the goods going out the other way round (MovtoOutput); Aceptar

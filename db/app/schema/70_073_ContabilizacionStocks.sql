@@ -15,6 +15,20 @@ CREATE OR REPLACE VIEW "vNegEnlaceContableMovimientosAC" AS
       LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
       LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";
 
+-- The analytic split of a purchase delivery note line's goods when the postings apply analytics
+-- (PrcCrearAsientoAlbaranCompra.CrearAnalitica): the line's amount over the cost centres of its
+-- article by their percentage, on the stock account of the article's family, on the debit side,
+-- with the management centre of the line's warehouse.
+CREATE OR REPLACE VIEW "vNegEnlaceContableACArticuloAnalitico" AS
+    SELECT l."IDLineaAlbaran", f."CCStocks" AS "IDCContable", CAST('D' AS varchar(1)) AS "DH", l."IDObra",
+           aa."IDCentroCoste", al."IDCentroGestion", aa."Porcentaje",
+           l."ImporteA" * aa."Porcentaje" / 100 AS "ImporteA", l."ImporteB" * aa."Porcentaje" / 100 AS "ImporteB"
+      FROM "tbAlbaranCompraLinea" l
+      JOIN "tbArticuloAnalitica" aa ON aa."IDArticulo" = l."IDArticulo"
+      JOIN "tbMaestroArticulo" a ON a."IDArticulo" = l."IDArticulo"
+      LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia"
+      LEFT JOIN "tbMaestroAlmacen" al ON al."IDAlmacen" = l."IDAlmacen";
+
 -- A sales delivery note line to post (002 MALB "Contabilizar Linea Albarán", 039 CICONTAAV
 -- "Contabilizar"; PrcContabilizacionAlbaranVenta): its note's number, date and exchange rate, its
 -- states, its cost (the quantity served at the line's cost price), the customer's account of the

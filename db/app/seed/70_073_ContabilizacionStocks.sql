@@ -29,6 +29,11 @@ VALUES (9610002, 'AC073-1', date_trunc('year', now()) + interval '2 months', 'PR
 INSERT INTO tbalbarancompralinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idalmacen, qservida, precio, importe,
                                   importea, importeb, estadostock, estadofactura, especial, contabilizado)
 VALUES (9610021, 9610002, 'ART073', 'Silla', 'A4ALM', 5, 12, 60, 60, 60, 1, 0, true, 0);
+-- With analytics (CANALGEST), the chairs' cost centres split a line's goods: a special line received of 5 at 10.
+INSERT INTO tbarticuloanalitica (idarticulo, idcentrocoste, porcentaje) VALUES ('ART073', 'ADMMADGEN', 60), ('ART073', 'PRDBCNGEN', 40);
+INSERT INTO tbalbarancompralinea (idlineaalbaran, idalbaran, idarticulo, descarticulo, idalmacen, qservida, precio, importe,
+                                  importea, importeb, estadostock, estadofactura, especial, contabilizado)
+VALUES (9610022, 9610002, 'ART073', 'Silla', 'A4ALM', 5, 10, 50, 50, 50, 1, 0, true, 0);
 
 -- The sales delivery notes (002 MALB "Contabilizar Linea Albarán", 039 CICONTAAV "Contabilizar"): the
 -- customer's notes pending invoicing against the goods out of the stock account, at cost, as entries

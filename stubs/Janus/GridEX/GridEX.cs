@@ -25,7 +25,7 @@ namespace Janus.Windows.GridEX
         string dataMember = "";
         GridEXLayout designTimeLayout;
         int updating;
-        bool structureDirty;
+        bool structureDirty, formattingRow;
         bool binding;
         readonly Dictionary<object, Dictionary<GridEXColumn, object>> unbound = new Dictionary<object, Dictionary<GridEXColumn, object>>();
         readonly HashSet<object> checkedItems = new HashSet<object>();
@@ -351,6 +351,8 @@ namespace Janus.Windows.GridEX
             if (t != rootTable) return;
             if (updating > 0 || initializing) { structureDirty = true; return; }
             if ((structural || c == null || c.dgvColumn == null) && inBeginEdit) { rebuildAfterBeginEdit = true; return; }
+            // a column changed while a row is formatted (FormattingRow, inside the grid's painting) is not rebuilt under it
+            if ((structural || c == null || c.dgvColumn == null) && formattingRow) { structureDirty = true; return; }
             if (structural || c == null || c.dgvColumn == null) RebuildColumns();
             else ApplyColumnProperties(c);
             totals.Invalidate();
@@ -1530,8 +1532,8 @@ namespace Janus.Windows.GridEX
             var row = GetRow(e.RowIndex);
             if (row == null) return;
             var le = new RowLoadEventArgs(row);
-            OnLoadingRow(le);
-            OnFormattingRow(le);
+            formattingRow = true;
+            try { OnLoadingRow(le); OnFormattingRow(le); } finally { formattingRow = false; }
             formattedRows[e.RowIndex] = row;
         }
 
