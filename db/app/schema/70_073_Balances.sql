@@ -6,185 +6,27 @@
 -- period (tbDiarioContable.Mes) or its closing period (MesCierre, the "Cierre" views), in
 -- currency A or B, the names GetViewNameCuentaSaldoGeneralPorMeses composes.
 
-CREATE OR REPLACE VIEW "vFrmBalancePreImpresionPorMesA" AS
-SELECT d."IDEjercicio", d."IDCContable" AS "Cuenta",
-       SUM(CASE WHEN d."Mes" <= 1 THEN d."ImpApunteA" ELSE 0 END) AS "0",
-       SUM(CASE WHEN d."Mes" <= 1 THEN d."ImpDebeA" ELSE 0 END) AS "0D",
-       SUM(CASE WHEN d."Mes" <= 1 THEN d."ImpHaberA" ELSE 0 END) AS "0H",
-       SUM(CASE WHEN d."Mes" <= 2 THEN d."ImpApunteA" ELSE 0 END) AS "1",
-       SUM(CASE WHEN d."Mes" <= 2 THEN d."ImpDebeA" ELSE 0 END) AS "1D",
-       SUM(CASE WHEN d."Mes" <= 2 THEN d."ImpHaberA" ELSE 0 END) AS "1H",
-       SUM(CASE WHEN d."Mes" <= 3 THEN d."ImpApunteA" ELSE 0 END) AS "2",
-       SUM(CASE WHEN d."Mes" <= 3 THEN d."ImpDebeA" ELSE 0 END) AS "2D",
-       SUM(CASE WHEN d."Mes" <= 3 THEN d."ImpHaberA" ELSE 0 END) AS "2H",
-       SUM(CASE WHEN d."Mes" <= 4 THEN d."ImpApunteA" ELSE 0 END) AS "3",
-       SUM(CASE WHEN d."Mes" <= 4 THEN d."ImpDebeA" ELSE 0 END) AS "3D",
-       SUM(CASE WHEN d."Mes" <= 4 THEN d."ImpHaberA" ELSE 0 END) AS "3H",
-       SUM(CASE WHEN d."Mes" <= 5 THEN d."ImpApunteA" ELSE 0 END) AS "4",
-       SUM(CASE WHEN d."Mes" <= 5 THEN d."ImpDebeA" ELSE 0 END) AS "4D",
-       SUM(CASE WHEN d."Mes" <= 5 THEN d."ImpHaberA" ELSE 0 END) AS "4H",
-       SUM(CASE WHEN d."Mes" <= 6 THEN d."ImpApunteA" ELSE 0 END) AS "5",
-       SUM(CASE WHEN d."Mes" <= 6 THEN d."ImpDebeA" ELSE 0 END) AS "5D",
-       SUM(CASE WHEN d."Mes" <= 6 THEN d."ImpHaberA" ELSE 0 END) AS "5H",
-       SUM(CASE WHEN d."Mes" <= 7 THEN d."ImpApunteA" ELSE 0 END) AS "6",
-       SUM(CASE WHEN d."Mes" <= 7 THEN d."ImpDebeA" ELSE 0 END) AS "6D",
-       SUM(CASE WHEN d."Mes" <= 7 THEN d."ImpHaberA" ELSE 0 END) AS "6H",
-       SUM(CASE WHEN d."Mes" <= 8 THEN d."ImpApunteA" ELSE 0 END) AS "7",
-       SUM(CASE WHEN d."Mes" <= 8 THEN d."ImpDebeA" ELSE 0 END) AS "7D",
-       SUM(CASE WHEN d."Mes" <= 8 THEN d."ImpHaberA" ELSE 0 END) AS "7H",
-       SUM(CASE WHEN d."Mes" <= 9 THEN d."ImpApunteA" ELSE 0 END) AS "8",
-       SUM(CASE WHEN d."Mes" <= 9 THEN d."ImpDebeA" ELSE 0 END) AS "8D",
-       SUM(CASE WHEN d."Mes" <= 9 THEN d."ImpHaberA" ELSE 0 END) AS "8H",
-       SUM(CASE WHEN d."Mes" <= 10 THEN d."ImpApunteA" ELSE 0 END) AS "9",
-       SUM(CASE WHEN d."Mes" <= 10 THEN d."ImpDebeA" ELSE 0 END) AS "9D",
-       SUM(CASE WHEN d."Mes" <= 10 THEN d."ImpHaberA" ELSE 0 END) AS "9H",
-       SUM(CASE WHEN d."Mes" <= 11 THEN d."ImpApunteA" ELSE 0 END) AS "10",
-       SUM(CASE WHEN d."Mes" <= 11 THEN d."ImpDebeA" ELSE 0 END) AS "10D",
-       SUM(CASE WHEN d."Mes" <= 11 THEN d."ImpHaberA" ELSE 0 END) AS "10H",
-       SUM(CASE WHEN d."Mes" <= 12 THEN d."ImpApunteA" ELSE 0 END) AS "11",
-       SUM(CASE WHEN d."Mes" <= 12 THEN d."ImpDebeA" ELSE 0 END) AS "11D",
-       SUM(CASE WHEN d."Mes" <= 12 THEN d."ImpHaberA" ELSE 0 END) AS "11H",
-       SUM(CASE WHEN d."Mes" <= 13 THEN d."ImpApunteA" ELSE 0 END) AS "12",
-       SUM(CASE WHEN d."Mes" <= 13 THEN d."ImpDebeA" ELSE 0 END) AS "12D",
-       SUM(CASE WHEN d."Mes" <= 13 THEN d."ImpHaberA" ELSE 0 END) AS "12H",
-       SUM(d."ImpApunteA") AS "Saldo", SUM(d."ImpDebeA") AS "SaldoD", SUM(d."ImpHaberA") AS "SaldoH"
-  FROM "tbDiarioContable" d
- GROUP BY d."IDEjercicio", d."IDCContable";
-
-CREATE OR REPLACE VIEW "vFrmBalancePreImpresionPorMesB" AS
-SELECT d."IDEjercicio", d."IDCContable" AS "Cuenta",
-       SUM(CASE WHEN d."Mes" <= 1 THEN d."ImpApunteB" ELSE 0 END) AS "0",
-       SUM(CASE WHEN d."Mes" <= 1 THEN d."ImpDebeB" ELSE 0 END) AS "0D",
-       SUM(CASE WHEN d."Mes" <= 1 THEN d."ImpHaberB" ELSE 0 END) AS "0H",
-       SUM(CASE WHEN d."Mes" <= 2 THEN d."ImpApunteB" ELSE 0 END) AS "1",
-       SUM(CASE WHEN d."Mes" <= 2 THEN d."ImpDebeB" ELSE 0 END) AS "1D",
-       SUM(CASE WHEN d."Mes" <= 2 THEN d."ImpHaberB" ELSE 0 END) AS "1H",
-       SUM(CASE WHEN d."Mes" <= 3 THEN d."ImpApunteB" ELSE 0 END) AS "2",
-       SUM(CASE WHEN d."Mes" <= 3 THEN d."ImpDebeB" ELSE 0 END) AS "2D",
-       SUM(CASE WHEN d."Mes" <= 3 THEN d."ImpHaberB" ELSE 0 END) AS "2H",
-       SUM(CASE WHEN d."Mes" <= 4 THEN d."ImpApunteB" ELSE 0 END) AS "3",
-       SUM(CASE WHEN d."Mes" <= 4 THEN d."ImpDebeB" ELSE 0 END) AS "3D",
-       SUM(CASE WHEN d."Mes" <= 4 THEN d."ImpHaberB" ELSE 0 END) AS "3H",
-       SUM(CASE WHEN d."Mes" <= 5 THEN d."ImpApunteB" ELSE 0 END) AS "4",
-       SUM(CASE WHEN d."Mes" <= 5 THEN d."ImpDebeB" ELSE 0 END) AS "4D",
-       SUM(CASE WHEN d."Mes" <= 5 THEN d."ImpHaberB" ELSE 0 END) AS "4H",
-       SUM(CASE WHEN d."Mes" <= 6 THEN d."ImpApunteB" ELSE 0 END) AS "5",
-       SUM(CASE WHEN d."Mes" <= 6 THEN d."ImpDebeB" ELSE 0 END) AS "5D",
-       SUM(CASE WHEN d."Mes" <= 6 THEN d."ImpHaberB" ELSE 0 END) AS "5H",
-       SUM(CASE WHEN d."Mes" <= 7 THEN d."ImpApunteB" ELSE 0 END) AS "6",
-       SUM(CASE WHEN d."Mes" <= 7 THEN d."ImpDebeB" ELSE 0 END) AS "6D",
-       SUM(CASE WHEN d."Mes" <= 7 THEN d."ImpHaberB" ELSE 0 END) AS "6H",
-       SUM(CASE WHEN d."Mes" <= 8 THEN d."ImpApunteB" ELSE 0 END) AS "7",
-       SUM(CASE WHEN d."Mes" <= 8 THEN d."ImpDebeB" ELSE 0 END) AS "7D",
-       SUM(CASE WHEN d."Mes" <= 8 THEN d."ImpHaberB" ELSE 0 END) AS "7H",
-       SUM(CASE WHEN d."Mes" <= 9 THEN d."ImpApunteB" ELSE 0 END) AS "8",
-       SUM(CASE WHEN d."Mes" <= 9 THEN d."ImpDebeB" ELSE 0 END) AS "8D",
-       SUM(CASE WHEN d."Mes" <= 9 THEN d."ImpHaberB" ELSE 0 END) AS "8H",
-       SUM(CASE WHEN d."Mes" <= 10 THEN d."ImpApunteB" ELSE 0 END) AS "9",
-       SUM(CASE WHEN d."Mes" <= 10 THEN d."ImpDebeB" ELSE 0 END) AS "9D",
-       SUM(CASE WHEN d."Mes" <= 10 THEN d."ImpHaberB" ELSE 0 END) AS "9H",
-       SUM(CASE WHEN d."Mes" <= 11 THEN d."ImpApunteB" ELSE 0 END) AS "10",
-       SUM(CASE WHEN d."Mes" <= 11 THEN d."ImpDebeB" ELSE 0 END) AS "10D",
-       SUM(CASE WHEN d."Mes" <= 11 THEN d."ImpHaberB" ELSE 0 END) AS "10H",
-       SUM(CASE WHEN d."Mes" <= 12 THEN d."ImpApunteB" ELSE 0 END) AS "11",
-       SUM(CASE WHEN d."Mes" <= 12 THEN d."ImpDebeB" ELSE 0 END) AS "11D",
-       SUM(CASE WHEN d."Mes" <= 12 THEN d."ImpHaberB" ELSE 0 END) AS "11H",
-       SUM(CASE WHEN d."Mes" <= 13 THEN d."ImpApunteB" ELSE 0 END) AS "12",
-       SUM(CASE WHEN d."Mes" <= 13 THEN d."ImpDebeB" ELSE 0 END) AS "12D",
-       SUM(CASE WHEN d."Mes" <= 13 THEN d."ImpHaberB" ELSE 0 END) AS "12H",
-       SUM(d."ImpApunteB") AS "Saldo", SUM(d."ImpDebeB") AS "SaldoD", SUM(d."ImpHaberB") AS "SaldoH"
-  FROM "tbDiarioContable" d
- GROUP BY d."IDEjercicio", d."IDCContable";
-
-CREATE OR REPLACE VIEW "vFrmBalancePreImpresionPorMesCierreA" AS
-SELECT d."IDEjercicio", d."IDCContable" AS "Cuenta",
-       SUM(CASE WHEN d."MesCierre" <= 1 THEN d."ImpApunteA" ELSE 0 END) AS "0",
-       SUM(CASE WHEN d."MesCierre" <= 1 THEN d."ImpDebeA" ELSE 0 END) AS "0D",
-       SUM(CASE WHEN d."MesCierre" <= 1 THEN d."ImpHaberA" ELSE 0 END) AS "0H",
-       SUM(CASE WHEN d."MesCierre" <= 2 THEN d."ImpApunteA" ELSE 0 END) AS "1",
-       SUM(CASE WHEN d."MesCierre" <= 2 THEN d."ImpDebeA" ELSE 0 END) AS "1D",
-       SUM(CASE WHEN d."MesCierre" <= 2 THEN d."ImpHaberA" ELSE 0 END) AS "1H",
-       SUM(CASE WHEN d."MesCierre" <= 3 THEN d."ImpApunteA" ELSE 0 END) AS "2",
-       SUM(CASE WHEN d."MesCierre" <= 3 THEN d."ImpDebeA" ELSE 0 END) AS "2D",
-       SUM(CASE WHEN d."MesCierre" <= 3 THEN d."ImpHaberA" ELSE 0 END) AS "2H",
-       SUM(CASE WHEN d."MesCierre" <= 4 THEN d."ImpApunteA" ELSE 0 END) AS "3",
-       SUM(CASE WHEN d."MesCierre" <= 4 THEN d."ImpDebeA" ELSE 0 END) AS "3D",
-       SUM(CASE WHEN d."MesCierre" <= 4 THEN d."ImpHaberA" ELSE 0 END) AS "3H",
-       SUM(CASE WHEN d."MesCierre" <= 5 THEN d."ImpApunteA" ELSE 0 END) AS "4",
-       SUM(CASE WHEN d."MesCierre" <= 5 THEN d."ImpDebeA" ELSE 0 END) AS "4D",
-       SUM(CASE WHEN d."MesCierre" <= 5 THEN d."ImpHaberA" ELSE 0 END) AS "4H",
-       SUM(CASE WHEN d."MesCierre" <= 6 THEN d."ImpApunteA" ELSE 0 END) AS "5",
-       SUM(CASE WHEN d."MesCierre" <= 6 THEN d."ImpDebeA" ELSE 0 END) AS "5D",
-       SUM(CASE WHEN d."MesCierre" <= 6 THEN d."ImpHaberA" ELSE 0 END) AS "5H",
-       SUM(CASE WHEN d."MesCierre" <= 7 THEN d."ImpApunteA" ELSE 0 END) AS "6",
-       SUM(CASE WHEN d."MesCierre" <= 7 THEN d."ImpDebeA" ELSE 0 END) AS "6D",
-       SUM(CASE WHEN d."MesCierre" <= 7 THEN d."ImpHaberA" ELSE 0 END) AS "6H",
-       SUM(CASE WHEN d."MesCierre" <= 8 THEN d."ImpApunteA" ELSE 0 END) AS "7",
-       SUM(CASE WHEN d."MesCierre" <= 8 THEN d."ImpDebeA" ELSE 0 END) AS "7D",
-       SUM(CASE WHEN d."MesCierre" <= 8 THEN d."ImpHaberA" ELSE 0 END) AS "7H",
-       SUM(CASE WHEN d."MesCierre" <= 9 THEN d."ImpApunteA" ELSE 0 END) AS "8",
-       SUM(CASE WHEN d."MesCierre" <= 9 THEN d."ImpDebeA" ELSE 0 END) AS "8D",
-       SUM(CASE WHEN d."MesCierre" <= 9 THEN d."ImpHaberA" ELSE 0 END) AS "8H",
-       SUM(CASE WHEN d."MesCierre" <= 10 THEN d."ImpApunteA" ELSE 0 END) AS "9",
-       SUM(CASE WHEN d."MesCierre" <= 10 THEN d."ImpDebeA" ELSE 0 END) AS "9D",
-       SUM(CASE WHEN d."MesCierre" <= 10 THEN d."ImpHaberA" ELSE 0 END) AS "9H",
-       SUM(CASE WHEN d."MesCierre" <= 11 THEN d."ImpApunteA" ELSE 0 END) AS "10",
-       SUM(CASE WHEN d."MesCierre" <= 11 THEN d."ImpDebeA" ELSE 0 END) AS "10D",
-       SUM(CASE WHEN d."MesCierre" <= 11 THEN d."ImpHaberA" ELSE 0 END) AS "10H",
-       SUM(CASE WHEN d."MesCierre" <= 12 THEN d."ImpApunteA" ELSE 0 END) AS "11",
-       SUM(CASE WHEN d."MesCierre" <= 12 THEN d."ImpDebeA" ELSE 0 END) AS "11D",
-       SUM(CASE WHEN d."MesCierre" <= 12 THEN d."ImpHaberA" ELSE 0 END) AS "11H",
-       SUM(CASE WHEN d."MesCierre" <= 13 THEN d."ImpApunteA" ELSE 0 END) AS "12",
-       SUM(CASE WHEN d."MesCierre" <= 13 THEN d."ImpDebeA" ELSE 0 END) AS "12D",
-       SUM(CASE WHEN d."MesCierre" <= 13 THEN d."ImpHaberA" ELSE 0 END) AS "12H",
-       SUM(d."ImpApunteA") AS "Saldo", SUM(d."ImpDebeA") AS "SaldoD", SUM(d."ImpHaberA") AS "SaldoH"
-  FROM "tbDiarioContable" d
- GROUP BY d."IDEjercicio", d."IDCContable";
-
-CREATE OR REPLACE VIEW "vFrmBalancePreImpresionPorMesCierreB" AS
-SELECT d."IDEjercicio", d."IDCContable" AS "Cuenta",
-       SUM(CASE WHEN d."MesCierre" <= 1 THEN d."ImpApunteB" ELSE 0 END) AS "0",
-       SUM(CASE WHEN d."MesCierre" <= 1 THEN d."ImpDebeB" ELSE 0 END) AS "0D",
-       SUM(CASE WHEN d."MesCierre" <= 1 THEN d."ImpHaberB" ELSE 0 END) AS "0H",
-       SUM(CASE WHEN d."MesCierre" <= 2 THEN d."ImpApunteB" ELSE 0 END) AS "1",
-       SUM(CASE WHEN d."MesCierre" <= 2 THEN d."ImpDebeB" ELSE 0 END) AS "1D",
-       SUM(CASE WHEN d."MesCierre" <= 2 THEN d."ImpHaberB" ELSE 0 END) AS "1H",
-       SUM(CASE WHEN d."MesCierre" <= 3 THEN d."ImpApunteB" ELSE 0 END) AS "2",
-       SUM(CASE WHEN d."MesCierre" <= 3 THEN d."ImpDebeB" ELSE 0 END) AS "2D",
-       SUM(CASE WHEN d."MesCierre" <= 3 THEN d."ImpHaberB" ELSE 0 END) AS "2H",
-       SUM(CASE WHEN d."MesCierre" <= 4 THEN d."ImpApunteB" ELSE 0 END) AS "3",
-       SUM(CASE WHEN d."MesCierre" <= 4 THEN d."ImpDebeB" ELSE 0 END) AS "3D",
-       SUM(CASE WHEN d."MesCierre" <= 4 THEN d."ImpHaberB" ELSE 0 END) AS "3H",
-       SUM(CASE WHEN d."MesCierre" <= 5 THEN d."ImpApunteB" ELSE 0 END) AS "4",
-       SUM(CASE WHEN d."MesCierre" <= 5 THEN d."ImpDebeB" ELSE 0 END) AS "4D",
-       SUM(CASE WHEN d."MesCierre" <= 5 THEN d."ImpHaberB" ELSE 0 END) AS "4H",
-       SUM(CASE WHEN d."MesCierre" <= 6 THEN d."ImpApunteB" ELSE 0 END) AS "5",
-       SUM(CASE WHEN d."MesCierre" <= 6 THEN d."ImpDebeB" ELSE 0 END) AS "5D",
-       SUM(CASE WHEN d."MesCierre" <= 6 THEN d."ImpHaberB" ELSE 0 END) AS "5H",
-       SUM(CASE WHEN d."MesCierre" <= 7 THEN d."ImpApunteB" ELSE 0 END) AS "6",
-       SUM(CASE WHEN d."MesCierre" <= 7 THEN d."ImpDebeB" ELSE 0 END) AS "6D",
-       SUM(CASE WHEN d."MesCierre" <= 7 THEN d."ImpHaberB" ELSE 0 END) AS "6H",
-       SUM(CASE WHEN d."MesCierre" <= 8 THEN d."ImpApunteB" ELSE 0 END) AS "7",
-       SUM(CASE WHEN d."MesCierre" <= 8 THEN d."ImpDebeB" ELSE 0 END) AS "7D",
-       SUM(CASE WHEN d."MesCierre" <= 8 THEN d."ImpHaberB" ELSE 0 END) AS "7H",
-       SUM(CASE WHEN d."MesCierre" <= 9 THEN d."ImpApunteB" ELSE 0 END) AS "8",
-       SUM(CASE WHEN d."MesCierre" <= 9 THEN d."ImpDebeB" ELSE 0 END) AS "8D",
-       SUM(CASE WHEN d."MesCierre" <= 9 THEN d."ImpHaberB" ELSE 0 END) AS "8H",
-       SUM(CASE WHEN d."MesCierre" <= 10 THEN d."ImpApunteB" ELSE 0 END) AS "9",
-       SUM(CASE WHEN d."MesCierre" <= 10 THEN d."ImpDebeB" ELSE 0 END) AS "9D",
-       SUM(CASE WHEN d."MesCierre" <= 10 THEN d."ImpHaberB" ELSE 0 END) AS "9H",
-       SUM(CASE WHEN d."MesCierre" <= 11 THEN d."ImpApunteB" ELSE 0 END) AS "10",
-       SUM(CASE WHEN d."MesCierre" <= 11 THEN d."ImpDebeB" ELSE 0 END) AS "10D",
-       SUM(CASE WHEN d."MesCierre" <= 11 THEN d."ImpHaberB" ELSE 0 END) AS "10H",
-       SUM(CASE WHEN d."MesCierre" <= 12 THEN d."ImpApunteB" ELSE 0 END) AS "11",
-       SUM(CASE WHEN d."MesCierre" <= 12 THEN d."ImpDebeB" ELSE 0 END) AS "11D",
-       SUM(CASE WHEN d."MesCierre" <= 12 THEN d."ImpHaberB" ELSE 0 END) AS "11H",
-       SUM(CASE WHEN d."MesCierre" <= 13 THEN d."ImpApunteB" ELSE 0 END) AS "12",
-       SUM(CASE WHEN d."MesCierre" <= 13 THEN d."ImpDebeB" ELSE 0 END) AS "12D",
-       SUM(CASE WHEN d."MesCierre" <= 13 THEN d."ImpHaberB" ELSE 0 END) AS "12H",
-       SUM(d."ImpApunteB") AS "Saldo", SUM(d."ImpDebeB") AS "SaldoD", SUM(d."ImpHaberB") AS "SaldoH"
-  FROM "tbDiarioContable" d
- GROUP BY d."IDEjercicio", d."IDCContable";
+-- The four are one view each of currency (A, B) and period column (Mes, MesCierre).
+DO $$
+DECLARE
+    v record;
+    cols text;
+BEGIN
+    FOR v IN SELECT * FROM (VALUES ('A', 'Mes', ''), ('B', 'Mes', ''), ('A', 'MesCierre', 'Cierre'), ('B', 'MesCierre', 'Cierre')) AS t(moneda, mes, nombre) LOOP
+        SELECT string_agg(format('SUM(CASE WHEN d.%1$I <= %2$s THEN d.%3$I ELSE 0 END) AS %4$I, '
+                                 'SUM(CASE WHEN d.%1$I <= %2$s THEN d.%5$I ELSE 0 END) AS %6$I, '
+                                 'SUM(CASE WHEN d.%1$I <= %2$s THEN d.%7$I ELSE 0 END) AS %8$I',
+                                 v.mes, k + 1, 'ImpApunte' || v.moneda, k::text, 'ImpDebe' || v.moneda, k || 'D',
+                                 'ImpHaber' || v.moneda, k || 'H'), ', ' ORDER BY k)
+          INTO cols FROM generate_series(0, 12) AS k;
+        EXECUTE format('CREATE OR REPLACE VIEW %I AS SELECT d."IDEjercicio", d."IDCContable" AS "Cuenta", %s, '
+                       'SUM(d.%I) AS "Saldo", SUM(d.%I) AS "SaldoD", SUM(d.%I) AS "SaldoH" '
+                       'FROM "tbDiarioContable" d GROUP BY d."IDEjercicio", d."IDCContable"',
+                       'vFrmBalancePreImpresionPorMes' || v.nombre || v.moneda, cols,
+                       'ImpApunte' || v.moneda, 'ImpDebe' || v.moneda, 'ImpHaber' || v.moneda);
+    END LOOP;
+END
+$$;
 
 -- A custom balance's kind (enumbpTipoBalance) and titles, which the dialog and the evaluator read,
 -- and its lines' text and the amount of each column, which the evaluator writes (Saldo0 the first
