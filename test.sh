@@ -25,15 +25,19 @@ for t in bin/*.Tests.dll; do
   # then stops in its crash report until the timeout. And now and then the X display that xvfb-run
   # started for the assembly can't be opened by its first window (WinForms' X driver then fails in its
   # type initializer, and every test of the assembly with it). Such a run is printed and the assembly
-  # run again, on a display of its own.
+  # run again, on a display of its own, without the tests that passed before the crash (their changes
+  # to the data are kept, and the tests after them count on those).
+  p0=0
   if grep -q "^Got a SIG\|type initializer for 'System.Windows.Forms.WindowsFormsSynchronizationContext'" "$log"; then
-    cat "$log"; echo "$t: Mono crashed in native code or found no display, run again" >&2; run "$t" > "$log" 2>&1 || true
+    cat "$log"; echo "$t: Mono crashed in native code or found no display, run again" >&2
+    sed -n 's/^PASS //p' "$log" > "$log.done"; p0=$(wc -l < "$log.done")
+    TEST_DONE="$log.done" run "$t" > "$log" 2>&1 || true
   fi
   cat "$log"
   read -r p f < <(sed -n 's/^\([0-9]*\) passed, \([0-9]*\) failed.*/\1 \2/p' "$log" | tail -1) || true
-  rm -f "$log"
+  rm -f "$log" "$log.done"
   if [ -z "${p:-}" ]; then echo "$t: no closing line" >&2; f=1; p=0; fi
-  passed=$((passed + p)); failed=$((failed + f))
+  passed=$((passed + p0 + p)); failed=$((failed + f))
 done
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ]

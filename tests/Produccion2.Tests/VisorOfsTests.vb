@@ -1,5 +1,6 @@
 ' 062 VisorOfs: the work orders' time-line (Producción > Planificación > Visor de Órdenes de
-' Fabricación) over the order OF-V62 of 10 desks, its operation at centre P50CEN tomorrow from 08:00
+' Fabricación) over the order OF-V62 of 10 desks, its operation at centre P50CEN from 08:00 on the first
+' day from tomorrow that it and the next are working days
 ' (db/app/seed/51_062_VisorOfs.sql, on 050's desk and centre).
 <TestFixture()> Public Class VisorOfsPantallasTests
 
@@ -17,7 +18,7 @@
     ''' </summary>
     <Test()> Public Sub frmVisorMuestraLaOperacionEnSuCentroYGuardaSuNuevaFecha()
         Dim form As System.Windows.Forms.Form = Pantallas.Abrir("VISOROFS")
-        Dim inicio As Date = Date.Today.AddDays(1).AddHours(8)
+        Dim inicio As Date = CDate(New DataEngine().Filter("tbOrdenRuta", New NumberFilterItem("IDOrdenRuta", 996202)).Rows(0)("FechaInicio"))
         Try
             Dim cf As Cyrinex.Expertis.Application.ERP.CFControl = Pantallas.Control(Of Cyrinex.Expertis.Application.ERP.CFControl)(form, "CFControl1")
             Dim fila As Integer = cf.GetRowIndex("P50CEN")

@@ -5,9 +5,13 @@ using NUnit.Framework;
 
 // Runs every [Test] of the assemblies named on the command line (SetUp/TearDown and
 // OneTimeSetUp/OneTimeTearDown honoured) and closes with the line "N passed, N failed".
+// TEST_DONE names a file of tests, one full name a line, that an earlier run of the same assembly
+// passed before Mono stopped in native code: they are left out, as the data holds their changes.
 static class Program
 {
     static int passed, failed, skipped;
+    static System.Collections.Generic.HashSet<string> done = new System.Collections.Generic.HashSet<string>(
+        System.IO.File.Exists(Environment.GetEnvironmentVariable("TEST_DONE") ?? "") ? System.IO.File.ReadAllLines(Environment.GetEnvironmentVariable("TEST_DONE")) : new string[0]);
 
     static int Main(string[] args)
     {
@@ -33,7 +37,7 @@ static class Program
 
     static void RunFixture(Type type, string filter)
     {
-        var tests = type.GetMethods().Where(IsTest).Where(m => string.IsNullOrEmpty(filter) || (type.FullName + "." + m.Name).Contains(filter)).OrderBy(m => m.Name).ToArray();
+        var tests = type.GetMethods().Where(IsTest).Where(m => string.IsNullOrEmpty(filter) || (type.FullName + "." + m.Name).Contains(filter)).Where(m => !done.Contains(type.FullName + "." + m.Name)).OrderBy(m => m.Name).ToArray();
         if (tests.Length == 0) return;
         object fixture = Activator.CreateInstance(type);
         try
@@ -59,6 +63,7 @@ static class Program
     static void RunTest(object fixture, Type type, MethodInfo test, object[] arguments)
     {
         string name = type.FullName + "." + test.Name + (arguments == null ? "" : "(" + string.Join(", ", arguments) + ")");
+        if (done.Contains(name)) return;
         try
         {
             using (new NUnit.Framework.Internal.TestExecutionContext.IsolatedContext())
