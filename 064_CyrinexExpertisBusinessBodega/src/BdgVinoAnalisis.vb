@@ -9,6 +9,16 @@ Public Class BdgVinoAnalisis
         MyBase.New(cnEntidad)
     End Sub
 
+    Protected Overrides Sub RegisterAddnewTasks(ByVal addnewProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
+        MyBase.RegisterAddnewTasks(addnewProcess)
+        addnewProcess.AddTask(Of DataRow)(AddressOf AsignarClave)
+    End Sub
+
+    ''' <summary>A new analysis (005's frmNuevoAnalisis starts from one) takes its id.</summary>
+    <Task()> Public Shared Sub AsignarClave(ByVal data As DataRow, ByVal services As ServiceProvider)
+        data("IDVinoAnalisis") = Guid.NewGuid
+    End Sub
+
     ''' <summary>A wine's new analysis: its date, template, notes, wine and the counter that numbers it
     ''' (empty: the analyses' default counter).</summary>
     <Serializable()> Public Class DataCrearAnalisisVino

@@ -86,6 +86,40 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>The wine's traceability's "Lanzar Análisis" on T26 (D005B): the new analysis dialog shows T26's tank and lot,
+    ''' and accepted with the template B005AN it writes T26's analysis with its variable's line and opens it in BDGVA.</summary>
+    <Test()> Public Sub LanzarAnalisisCreaElAnalisisDelVino()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGTRAZVINO"), SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"D005B"}))
+            Dim origen As Control = Pantallas.Control(Of Control)(form, "BdgOrigenVino1")
+            Dim vinos As Janus.Windows.GridEX.GridEX = Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(origen, "grdVinos")
+            Pantallas.SinMensajes(Sub() vinos.Row = Pantallas.Fila(vinos, "Lote", "T26"))
+            Dim lote As String = Nothing
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(origen, "mnuLanzarAnalisis").PerformClick(),
+                Function(f As Form, t As String) As DialogResult
+                    lote = Pantallas.Campo(Of Control)(f, "txtDeposito").Text & "/" & Pantallas.Campo(Of Control)(f, "txtLote").Text
+                    Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(f, "AdvIDAnalisis").Value = "B005AN"
+                    Pantallas.Campo(Of System.Windows.Forms.Button)(f, "cmdAceptar").PerformClick()
+                    Return DialogResult.OK
+                End Function)
+            CollectionAssert.AreEqual(New String() {"Nuevo Análisis"}, textos)
+            Assert.AreEqual("D005B/T26", lote)
+            Dim analisis As DataTable = New DataEngine().Filter("tbBdgVinoAnalisis", New GuidFilterItem("IDVino", VinoT26))
+            Assert.AreEqual(1, analisis.Rows.Count)
+            Assert.AreEqual(1, New DataEngine().Filter("tbBdgVinoVariable", New GuidFilterItem("IDVinoAnalisis", analisis.Rows(0)("IDVinoAnalisis"))).Rows.Count)
+            Assert.IsTrue(ExpertisApp.IsFormOpen("BDGVA"))
+        Finally
+            Pantallas.Cerrar()
+            Dim ba As New BdgVinoAnalisis
+            For Each r As DataRow In ba.Filter(New GuidFilterItem("IDVino", VinoT26)).Rows
+                Dim bv As New BdgVinoVariable
+                bv.Delete(bv.Filter(New GuidFilterItem("IDVinoAnalisis", r("IDVinoAnalisis"))))
+                ba.Delete(ba.SelOnPrimaryKey(r("IDVinoAnalisis")))
+            Next
+        End Try
+    End Sub
+
     ''' <summary>A wine's traceability stops at a wine made by an operation of the type asked for: T26 made by
     ''' OP085-2 (B005TRA) shows alone; with no type it shows its wines in their shares (75% and 25%).</summary>
     <Test()> Public Sub ExplosionTrazabilidadSeDetieneEnElTipoDeOperacion()
