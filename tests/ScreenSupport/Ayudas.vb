@@ -35,7 +35,8 @@ Public NotInheritable Class Ayudas
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not f.Modal OrElse Not f.Visible Then Continue For
+                                       ' The progress window (FrmProgresoProceso) closes itself when its work ends; slow work shows it.
+                                       If Not f.Modal OrElse Not f.Visible OrElse f.GetType().Name = "FrmProgresoProceso" Then Continue For
                                        Dim campo As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                        If campo Is Nothing AndAlso dialogo IsNot Nothing Then
                                            dialogo(f)
