@@ -259,6 +259,21 @@
     ' months (the dialog's defaults): its first column, January, gives the bank's 1000 on the debit
     ' line and the sales' 1000 on the credit line, in the report's lines.
     <Test()> Public Sub ElBalancePersonalizadoAcumuladoDaLosSaldosDelMes()
+        Dim lineas As DataTable = BalancePersonalizado(Nothing)
+        Assert.AreEqual(1000, CDbl(lineas.Select("Secuencia = 1")(0)("Saldo0")), 0.001)
+        Assert.AreEqual(1000, CDbl(lineas.Select("Secuencia = 2")(0)("Saldo0")), 0.001)
+    End Sub
+
+    ' ... and with a cost centre range, each account's share of that centre (the CC views): the sales'
+    ' 600 of ADMMADGEN (073's seed), and nothing of the bank's line, which has no centres.
+    <Test()> Public Sub ElBalancePersonalizadoPorCentroDeCosteDaSuParte()
+        Dim lineas As DataTable = BalancePersonalizado("ADMMADGEN")
+        Assert.AreEqual(0, CDbl(Nz(lineas.Select("Secuencia = 1")(0)("Saldo0"), 0)), 0.001)
+        Assert.AreEqual(600, CDbl(lineas.Select("Secuencia = 2")(0)("Saldo0")), 0.001)
+    End Sub
+
+    ' DIABAL's lines as the balance's report takes them, with the cost centre range given, if any.
+    Private Function BalancePersonalizado(centroCoste As String) As DataTable
         Dim ht As New Hashtable
         ht("Ejercicio") = Ejercicio
         Dim form As FormBase = Nothing
@@ -279,6 +294,10 @@
                     Pantallas.Control(Of AdvSearch)(f, "advPeriodoDesde").Text = "1"
                     Pantallas.Control(Of AdvSearch)(f, "advPeriodoHasta").Text = "12"
                     Pantallas.Campo(Of System.Windows.Forms.CheckBox)(f, "chkPreview").Checked = True
+                    If centroCoste IsNot Nothing Then
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cboCCosteD").Value = centroCoste
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(f, "cboCCosteH").Value = centroCoste
+                    End If
                     ' Mono closes a modal dialog as soon as its OK button sets DialogResult, before the
                     ' click runs; the dialog lets it close (mblnCerrar) as .NET would after the click.
                     f.GetType().GetField("mblnCerrar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, True)
@@ -292,10 +311,8 @@
         End Try
         CollectionAssert.IsEmpty(textos)
         Dim datos As Object = Ayudas.Documento().Subreports("subDebe").Database.Tables(0).DataSource
-        Dim lineas As DataTable = If(TypeOf datos Is DataSet, DirectCast(datos, DataSet).Tables(0), DirectCast(datos, DataTable))
-        Assert.AreEqual(1000, CDbl(lineas.Select("Secuencia = 1")(0)("Saldo0")), 0.001)
-        Assert.AreEqual(1000, CDbl(lineas.Select("Secuencia = 2")(0)("Saldo0")), 0.001)
-    End Sub
+        Return If(TypeOf datos Is DataSet, DirectCast(datos, DataSet).Tables(0), DirectCast(datos, DataTable))
+    End Function
 
     ' The result regularisation leaves the sales account at zero and takes its balance to 129.
     <Test()> Public Sub LaRegularizacionLlevaLosGrupos6y7AlResultado()

@@ -28,6 +28,35 @@ BEGIN
 END
 $$;
 
+-- With a cost or management centre range (the "CC" views) or an analytic level range (the
+-- "NivelAnalitica" ones) the balance reads the journal's lines by their centres: each centre's share
+-- (tbDiarioContableCentro) with its line's sign, as DiarioContable's analytic queries take it, by
+-- IDCentroCoste and IDCentroGestion, and the levels of the cost centre (IDAnalitica1 to 5), which
+-- the range filters (ConfigurarConsultaAnalitica) name; the code reads no debit or credit of them.
+DO $$
+DECLARE
+    v record;
+    cols text;
+BEGIN
+    FOR v IN SELECT * FROM (VALUES ('A'), ('B')) AS m(moneda)
+             CROSS JOIN (VALUES ('Mes', ''), ('MesCierre', 'Cierre')) AS p(mes, nombre)
+             CROSS JOIN (VALUES ('CC', ''),
+                                ('NivelAnalitica', ', a."IDAnalitica1", a."IDAnalitica2", a."IDAnalitica3", a."IDAnalitica4", a."IDAnalitica5"'))
+                        AS n(analitica, niveles) LOOP
+        SELECT string_agg(format('SUM(CASE WHEN d.%1$I <= %2$s THEN ABS(c.%3$I) * SIGN(d.%4$I) ELSE 0 END) AS %5$I',
+                                 v.mes, k + 1, 'Importe' || v.moneda, 'ImpApunte' || v.moneda, k::text), ', ' ORDER BY k)
+          INTO cols FROM generate_series(0, 12) AS k;
+        EXECUTE format('CREATE OR REPLACE VIEW %I AS SELECT d."IDEjercicio", d."IDCContable" AS "Cuenta", '
+                       'c."IDCentroCoste", c."IDCentroGestion"%s, %s, SUM(ABS(c.%I) * SIGN(d.%I)) AS "Saldo" '
+                       'FROM "tbDiarioContable" d INNER JOIN "tbDiarioContableCentro" c ON c."IDApunte" = d."IDApunte" '
+                       'LEFT JOIN "tbMaestroCentroCosteAnalitica" a ON a."IDCentroCoste" = c."IDCentroCoste" '
+                       'GROUP BY d."IDEjercicio", d."IDCContable", c."IDCentroCoste", c."IDCentroGestion"%s',
+                       'vFrmBalancePreImpresionPorMes' || v.nombre || v.analitica || v.moneda, v.niveles, cols,
+                       'Importe' || v.moneda, 'ImpApunte' || v.moneda, v.niveles);
+    END LOOP;
+END
+$$;
+
 -- A custom balance's kind (enumbpTipoBalance) and titles, which the dialog and the evaluator read,
 -- and its lines' text and the amount of each column, which the evaluator writes (Saldo0 the first
 -- column, Saldo1Acu an accumulated one past the 13th).
