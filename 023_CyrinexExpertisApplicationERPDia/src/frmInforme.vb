@@ -159,7 +159,9 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
 
         Private Sub frmInforme_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-            If mdtCierre IsNot Nothing Then mdtCierre.Clear()
+            ' Mono raises Closing as soon as the OK button sets DialogResult, before its click prints:
+            ' the periods, which the report's formulas read, are cleared only when the dialog closes.
+            If mblnCerrarFormulario AndAlso mdtCierre IsNot Nothing Then mdtCierre.Clear()
 
             ' Only paths that first set mblnCerrarFormulario can close the dialog. A failed
             ' validation in cmdAceptar_Click resets it, which cancels the close that the OK

@@ -1,6 +1,7 @@
 ' 023 Diario: the accumulated balances of an account print what the query shows, with the year's and
 ' the account's names and the currencies' decimals (issue 46). The chart of accounts MEJERCONT opens on
-' its year prints the accounts of the range and levels its pre-print dialog gives (issue 69).
+' its year prints the accounts of the range and levels its pre-print dialog gives (issue 69). The budgets
+' by account print their budget through their print dialog (issue 67).
 <TestFixture()> Public Class Informes023Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -51,6 +52,27 @@
         StringAssert.Contains("DIA24", doc.DataDefinition.FormulaFields("Ejercicio").Text)
         StringAssert.Contains("430000001", doc.DataDefinition.FormulaFields("CuentaDesde").Text)
         StringAssert.Contains("600000001", doc.DataDefinition.FormulaFields("CuentaHasta").Text)
+    End Sub
+
+    ' MPRC's "Imprimir" on DIA24 opens frmInforme with the year; Aceptar with its options as they open
+    ' (not comparative, no period, not grouped: PRNCA; Mayor 1, the only level a year without budget
+    ' digits offers) prints the purchases' group by month (both centres' 100 and 50 of month 1, 200 of
+    ' month 2), the year's 12 periods and the currency's decimals.
+    <Test()> Public Sub PresupuestosPorCuentaImprimenElPresupuestoAnual()
+        Dim form As Form = Ayudas.Abrir("MPRC")
+        Ayudas.Control(Of AdvSearch)(form, "FwiEjercicio").Text = "DIA24"
+        Assert.IsEmpty(Ayudas.Responder(Sub() Ayudas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "_Imprimir1").PerformClick(),
+                                        Function(t) DialogResult.OK,
+                                        Sub(f) Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(f, "cmdAceptar").PerformClick()))
+        Dim filas As DataRow() = Ayudas.Informe().Rows.Cast(Of DataRow)().ToArray()
+        Assert.AreEqual(1, filas.Length)
+        Assert.AreEqual("6", filas(0)("IDCContable"))
+        Assert.AreEqual(150, CDbl(filas(0)("Importe1")), 0.001)
+        Assert.AreEqual(200, CDbl(filas(0)("Importe2")), 0.001)
+        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = Ayudas.Documento()
+        Assert.AreEqual("'12'", Ayudas.Formula(doc, "NumPeriodos"))
+        Assert.AreEqual("'Periodo 12'", Ayudas.Formula(doc, "Periodo12"))
+        Assert.AreEqual("'2'", Ayudas.Formula(doc, "NDecimalesA"))
     End Sub
 
 End Class
