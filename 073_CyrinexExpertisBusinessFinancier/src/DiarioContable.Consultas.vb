@@ -54,7 +54,7 @@ Partial Public Class DiarioContable
     ''' account (its first LongitudCta digits, column Cuenta), period (IDPeriodo) and cost centre
     ''' (IDCentroCoste, empty for lines without distribution), with the balance in currency A
     ''' (SaldoA, debit positive). A line distributed among cost centres counts once per centre
-    ''' with the centre's amount. The management-centre range and the filter (on IDCContable,
+    ''' with the centre's amount, signed as its line. The management-centre range and the filter (on IDCContable,
     ''' IDCentroCoste, IDCentroGestion, IDEjercicio or Mes) narrow the lines.
     ''' </summary>
     <Task()> Public Shared Function SaldosCContablesPorPeriodo(ByVal data As DataSaldosCContablesPorPeriodo, ByVal services As ServiceProvider) As DataTable
@@ -68,8 +68,8 @@ Partial Public Class DiarioContable
 
         Dim n As Integer = IIf(data.LongitudCta > 0, data.LongitudCta, 20)
         Dim sql As String = "SELECT LEFT(s.IDCContable, " & n & ") AS Cuenta, s.Mes AS IDPeriodo, s.IDCentroCoste, SUM(s.Importe) AS SaldoA" & _
-            " FROM (SELECT d.IDEjercicio, d.IDCContable, d.Mes, COALESCE(c.IDCentroGestion, d.IDCentroGestion) AS IDCentroGestion, c.IDCentroCoste," & _
-            " COALESCE(c.ImporteA, d.ImpApunteA) AS Importe" & _
+            " FROM (SELECT d.IDEjercicio, d.IDCContable, d.Mes, c.IDCentroGestion, c.IDCentroCoste," & _
+            " COALESCE(ABS(c.ImporteA) * SIGN(d.ImpApunteA), d.ImpApunteA) AS Importe" & _
             " FROM tbDiarioContable d LEFT JOIN tbDiarioContableCentro c ON c.IDApunte = d.IDApunte) s" & _
             " WHERE " & AdminData.ComposeFilter(f) & _
             " GROUP BY LEFT(s.IDCContable, " & n & "), s.Mes, s.IDCentroCoste"
