@@ -160,7 +160,9 @@ Public Class CIPlusvalias
         If marcandoTodos Then Exit Sub
 
         With Grid
-            If e.CheckState = CheckStates.Checked Then
+            ' The checking event carries the row's state before the change (GridBase.CheckRecord):
+            ' Unchecked is a row being ticked.
+            If e.CheckState = CheckStates.Unchecked Then
                 ' Ticking fills the three amounts from the theoretical values, with net = gain
                 ' minus amortized; for example 1000 and 300 give a net of 700. Unticking leaves
                 ' the amounts in place.

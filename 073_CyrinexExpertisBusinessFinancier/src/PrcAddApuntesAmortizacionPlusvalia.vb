@@ -100,7 +100,7 @@ Public Class PrcAddApuntesAmortizacionPlusvalia
 
             Dim boElementos As New Negocio.ElementoAmortizable
             Dim dtElementos As DataTable
-            dtElementos = boElementos.Filter(New InListFilterItem("IDElemento", aElementos, FilterType.Numeric), "IdElemento")
+            dtElementos = boElementos.Filter(New InListFilterItem("IDElemento", aElementos, FilterType.String), "IdElemento")
 
             ' If no matching elements are found, no totals, register or history rows are saved.
             If Not IsNothing(dtElementos) AndAlso dtElementos.Rows.Count > 0 Then

@@ -307,10 +307,14 @@
         Assert.AreEqual("INM-SUB1", form.Grid.GetRow(i).Cells("IDSubvencion").Value)
     End Sub
 
-    <Test()> Public Sub CIPlusvaliasAbreSinElementosConPlusvaliaPendiente()
+    <Test()> Public Sub CIPlusvaliasListaLosElementosConPlusvaliaPendiente()
         Dim form As CIMnto = Consulta("CIPLUSVALIAS")
-        ' No seeded element has a revaluation gain.
-        Assert.AreEqual(0, form.Grid.RowCount)
+        ' INM-EL6 (5000, 1000 depreciated, bought in 2024): 2024's coefficient of 1.02 gives it 100, 20 depreciated.
+        Dim fila As Janus.Windows.GridEX.GridEXRow = form.Grid.GetRow(Ayudas.Fila(form.Grid, "IDElemento", "INM-EL6"))
+        Assert.AreEqual(100.0, CDbl(fila.Cells("ValorTotalPlusvaliaTeoricoA").Value))
+        Assert.AreEqual(20.0, CDbl(fila.Cells("ValorAmortizadoPlusvaliaTeoricoA").Value))
+        ' Not the one written off (INM-EL3), nor the one bought in a year with no coefficient (INM-EL4).
+        CollectionAssert.IsEmpty(Ayudas.Columna(form.Grid, "IDElemento").Intersect({"INM-EL3", "INM-EL4"}))
     End Sub
 
     <Test()> Public Sub CiValoracionInmovilizadoValoraLosElementosAUnMes()
@@ -477,6 +481,58 @@
             ea.Update(dt)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' CIPLUSVALIAS' "Contabilización" of INM-EL6 ticked (100 of gain, 20 of it depreciated): CISIMUCONT shows
+    ''' the machinery's account debited with the gain, the fund credited with its depreciated part and the
+    ''' revaluation reserve with the rest; Aceptar writes the entry and the element keeps the gain posted.
+    ''' </summary>
+    <Test()> Public Sub LaContabilizacionDeUnaPlusvaliaAsientaElActivoElFondoYLaReserva()
+        Dim form As CIMnto = Consulta("CIPLUSVALIAS")
+        Dim ea As New ElementoAmortizable
+        Dim registro As New AmortizacionRegistro
+        Try
+            Ayudas.Valor(form, "ClbFechaPropuesta", Today)
+            Ayudas.Marcar(form, "IDElemento", "INM-EL6")
+            Assert.IsEmpty(Ayudas.Accion(form, "Contabilización", Function(t As String) DialogResult.OK))
+            Dim simulacion As Form = ShellSession.Shell.MdiChildren.Last(Function(c) c.GetType().Name = "CISimulacionCont")
+            Dim asiento As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+            Assert.AreEqual(3, asiento.Rows.Count)
+            Apunte(asiento, "213000001", "D", 100)
+            Apunte(asiento, "281300001", "H", 20)
+            Apunte(asiento, "111000001", "H", 80)
+
+            Assert.IsEmpty(Pantallas.Responder(Sub() Pantallas.Comando(simulacion, "Aceptar"), DialogResult.OK))
+            Dim el As DataRow = ea.SelOnPrimaryKey("INM-EL6").Rows(0)
+            Assert.AreEqual(100.0, CDbl(el("ValorTotalPlusvaliaA")))
+            Assert.AreEqual(20.0, CDbl(el("ValorAmortizadoPlusvaliaA")))
+            Dim r As DataTable = registro.Filter(New StringFilterItem("IDElemento", "INM-EL6"))
+            Assert.AreEqual(1, r.Rows.Count)
+            Assert.AreEqual(3, New DiarioContable().Filter(FiltroAsiento(r.Rows(0))).Rows.Count)
+        Finally
+            Dim diario As New DiarioContable
+            Dim r As DataTable = registro.Filter(New StringFilterItem("IDElemento", "INM-EL6"))
+            For Each dr As DataRow In r.Rows
+                diario.Delete(diario.Filter(FiltroAsiento(dr)))
+            Next
+            registro.Delete(r)
+            Dim reval As New ElementoRevalorizacion
+            reval.Delete(reval.Filter(New StringFilterItem("IdElemento", "INM-EL6")))
+            Dim dt As DataTable = ea.SelOnPrimaryKey("INM-EL6")
+            For Each c As String In New String() {"ValorTotalPlusvalia", "ValorAmortizadoPlusvalia", "ValorNetoContablePlusvalia"}
+                dt.Rows(0)(c & "A") = 0 : dt.Rows(0)(c & "B") = 0
+            Next
+            ea.Update(dt)
+        End Try
+    End Sub
+
+    ''' <summary>The journal entry of a run of the register.</summary>
+    Private Shared Function FiltroAsiento(ByVal registro As DataRow) As Filter
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEjercicio", CStr(registro("IDEjercicio"))))
+        f.Add(New NumberFilterItem("NAsiento", CInt(registro("NAsiento"))))
+        Return f
+    End Function
 
     <Test()> Public Sub ElBotonDeAmortizacionMuestraLaTablaDelElemento()
         Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("MELAMORT"), SimpleMnto)

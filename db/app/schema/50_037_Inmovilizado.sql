@@ -362,14 +362,30 @@ SELECT u."IDLineaUbicacion", u."IDElemento", e."DescElemento", e."IDEstado", e."
        u."Fecha", u."IdCentroGestion", u."IdOperario" AS "IDOperario", u."Cantidad", u."Ubicacion"
   FROM "tbMaestroElementoAmortizUbicacion" u JOIN "tbMaestroElementoAmortizable" e ON e."IDElemento" = u."IDElemento";
 
--- The revaluation gains to depreciate (CIPlusvalias), with their theoretical values.
+-- The revaluation gains to post (CIPlusvalias, and 073 PrcContabilizacionPlusvalia and
+-- PrcAddApuntesAmortizacionPlusvalia by the run's IDProcess): the elements, not written off nor
+-- grants, whose theoretical gain (the coefficient of their purchase year, tbElementoPlusvalia, on
+-- their value and on what they depreciated) differs from the gain they hold. An element marked for
+-- a run (xTextCheck: CantidadMarca1 the gain, 2 its depreciated part, 3 the net, as ticked) takes
+-- the run's amounts; its fund account for gains is its group's, its asset account its invoice lines'.
 CREATE OR REPLACE VIEW "vPlusvaliaContActualizarElemento" AS
-SELECT e."IDElemento", e."DescElemento", e."IDInmovilizado", e."IDGrupoAmortizacion", e."IDActivo",
-       e."ValorTotalPlusvaliaA" AS "ValorTotalPlusvaliaTeoricoA", e."ValorAmortizadoPlusvaliaA" AS "ValorAmortizadoPlusvaliaTeoricoA",
-       e."ValorNetoContablePlusvaliaA", NULL::varchar AS "DescEjercicio",
+SELECT k."IdProcess" AS "IDProcess", e."IDElemento", e."DescElemento", e."IDInmovilizado", e."IDGrupoAmortizacion", e."IDActivo",
+       coalesce(k."CantidadMarca1", t."ValorTotalPlusvaliaTeoricoA") AS "ValorTotalPlusvaliaTeoricoA",
+       coalesce(k."CantidadMarca2", t."ValorAmortizadoPlusvaliaTeoricoA") AS "ValorAmortizadoPlusvaliaTeoricoA",
+       coalesce(k."CantidadMarca3", t."ValorTotalPlusvaliaTeoricoA" - t."ValorAmortizadoPlusvaliaTeoricoA") AS "ValorNetoContablePlusvaliaTeoricoA",
+       e."ValorTotalPlusvaliaA", e."ValorAmortizadoPlusvaliaA", e."ValorNetoContablePlusvaliaA", NULL::varchar AS "DescEjercicio",
+       e."FechaUltimaContabilizacion", g."CCFondoAmortizPlusvalia",
+       (SELECT min(l."IDCContable") FROM "tbElementoAmortizableFCL" f
+          JOIN "tbFacturaCompraLinea" l ON l."IDLineaFactura" = f."IDLineaFactura" WHERE f."IDElemento" = e."IDElemento") AS "IDCContableFC",
        0::double precision AS "CantidadMarca1", 0::double precision AS "CantidadMarca2", 0::double precision AS "CantidadMarca3"
   FROM "tbMaestroElementoAmortizable" e
- WHERE coalesce(e."Baja", false) = false AND coalesce(e."ValorTotalPlusvaliaA", 0) <> 0;
+  JOIN "tbElementoPlusvalia" p ON p."Año" = extract(year FROM e."FechaCompra")
+  CROSS JOIN LATERAL (SELECT round((coalesce(e."ValorTotalElementoA", 0) * (p."Coeficiente" - 1))::numeric, 2)::double precision AS "ValorTotalPlusvaliaTeoricoA",
+                             round((coalesce(e."ValorAmortizadoElementoA", 0) * (p."Coeficiente" - 1))::numeric, 2)::double precision AS "ValorAmortizadoPlusvaliaTeoricoA") t
+  LEFT JOIN "tbMaestroGrupoAmortizacion" g ON g."IDGrupoAmortiz" = e."IDGrupoAmortizacion"
+  LEFT JOIN "xTextCheck" k ON k."IdEnlace" = e."IDElemento"
+ WHERE coalesce(e."Baja", false) = false AND coalesce(e."Subvencion", false) = false
+   AND t."ValorTotalPlusvaliaTeoricoA" <> coalesce(e."ValorTotalPlusvaliaA", 0);
 
 -- The value of the elements at a month (CiValoracionInmovilizado): one row per element and run.
 CREATE OR REPLACE VIEW "vCIValoracionInmovilizado" AS

@@ -150,3 +150,18 @@ INSERT INTO tbelementoamortizablefcl (idelemento, idlineafactura, idfactura, imp
 -- INM-EL4's depreciation is split 60/40 between administration and production.
 INSERT INTO tbmaestroelementoamortizanalitica (idlineaanalitica, idelemento, idcentrogestion, idcentrocoste, porcentaje) VALUES
     (370402, 'INM-EL4', 'CG01', 'ADMMADGEN', 60), (370403, 'INM-EL4', 'CG01', 'PRDBCNGEN', 40) ON CONFLICT DO NOTHING;
+
+-- A compressor bought in 2024 (INM-EL6: 5000, LIN10, 1000 depreciated to the end of January of this
+-- year) with its revaluation gain pending (CIPlusvalias): 2024's coefficient of 1.02 gives it 100 of
+-- gain, 20 of it depreciated.
+INSERT INTO tbmaestroelementoamortizable (idelemento, descelemento, idinmovilizado, idgrupoamortizacion, idestado,
+    idtipoelemento, fechacompra, fechainiciocontabilizacion, pormeses, amortizacionautomatica, subvencion, baja,
+    idcodigoamortizacioncontable, idcodigoamortizaciontecnica, idcodigoamortizacionfiscal, vidacontableelemento,
+    dotacioncontableelementoa, porcentajeanualcontable,
+    valortotalelementoa, valortotalelementob, valortotalrevalelementoa, valortotalrevalelementob, valorresiduala, valorresidualb,
+    valoramortizadoelementoa, valoramortizadoelementob, valornetocontableelementoa, valornetocontableelementob,
+    fechaultimacontabilizacion, mesultimocontabilizado, "añoultimocontabilizado") VALUES
+    ('INM-EL6', 'Compresor', 'INM01', 'MAQ', 'ACT', 'MAT', '2024-01-01', '2024-01-01', true, true, false, false,
+     'LIN10', 'LIN10', 'LIN10', 10, 500, 10, 5000, 5000, 5000, 5000, 0, 0, 1000, 1000, 4000, 4000,
+     date_trunc('year', now()) + interval '1 month' - interval '1 day', 1, extract(year FROM now()))
+ON CONFLICT DO NOTHING;

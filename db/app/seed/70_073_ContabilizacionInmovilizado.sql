@@ -15,3 +15,15 @@ INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable
     ('INM', 'BajaParcialElemento', 'CuentaPerdidasBajaParcial', '671000001', 'D', ' Pérdidas', true),
     ('INM', 'BajaParcialElemento', 'CuentaFCBajaParcial', '213000001', 'H', ' Inmovilizado', true)
 ON CONFLICT DO NOTHING;
+
+-- The templates of the revaluation gains' posting (037 CIPlusvalias, PrcCrearAsientoPlusvalia): the
+-- asset's account (its invoice lines' where it has them) debited with the gain, the fund credited with
+-- its depreciated part (the element's group's fund for gains where it names one) and the revaluation
+-- reserve with the rest.
+INSERT INTO tbplancontable (idejercicio, idccontable, descccontable, auxiliar)
+VALUES (to_char(now(), 'YYYY'), '111000001', 'Reservas de revalorización', true) ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('INM', 'Plusvalia', 'CuentaFC', '213000001', 'D', ' Plusvalía', true),
+    ('INM', 'Plusvalia', 'CuentaFondoPlusvalia', '281300001', 'H', ' Fondo plusvalía', true),
+    ('INM', 'Plusvalia', 'CuentaReserva', '111000001', 'H', ' Reserva de revalorización', true)
+ON CONFLICT DO NOTHING;
