@@ -1264,12 +1264,12 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PlanContable = 0
         PresupSinAgrupacion = 0
         CentroCoste = 1
-        Analitica = 1
+        Analitica = 0
         Agrupacion = 2
         SoloAgrupacion = 2
         CentroCosteYAgrupacion = 3
         PresupConAgrupacion = 3
-        AnaliticaAgrupada = 3
+        AnaliticaAgrupada = 2
         Comercial = 4
         todos = -1
         ' Names the budget report dialog (023 frmInforme) uses.

@@ -1,7 +1,8 @@
 ' 023 Diario: the accumulated balances of an account print what the query shows, with the year's and
 ' the account's names and the currencies' decimals (issue 46). The chart of accounts MEJERCONT opens on
 ' its year prints the accounts of the range and levels its pre-print dialog gives (issue 69). The budgets
-' by account print their budget through their print dialog (issue 67).
+' by account print their budget through their print dialog (issue 67), and beside it the journal's
+' balances when comparative (issue 73).
 <TestFixture()> Public Class Informes023Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -73,6 +74,50 @@
         Assert.AreEqual("'12'", Ayudas.Formula(doc, "NumPeriodos"))
         Assert.AreEqual("'Periodo 12'", Ayudas.Formula(doc, "Periodo12"))
         Assert.AreEqual("'2'", Ayudas.Formula(doc, "NDecimalesA"))
+    End Sub
+
+    ' The same print with "Comparativo" ticked (PRCA), a purchase of 250 posted in February: the
+    ' purchases' group by month, each budget beside the journal's balance, 150 budgeted and nothing
+    ' spent in January, 200 budgeted and 250 spent in February (50 over).
+    <Test()> Public Sub PresupuestosPorCuentaImprimenElComparativoConLosSaldosDelDiario()
+        Dim bo As New DiarioContable
+        Dim asiento As DataTable = bo.AddNew()
+        For Each lado As String In {"D", "H"}
+            Dim r As DataRow = asiento.NewRow()
+            r("IDApunte") = -(asiento.Rows.Count + 1)
+            r("IDEjercicio") = "DIA24" : r("NAsiento") = 778 : r("FechaApunte") = #2/10/2024# : r("Mes") = 2
+            r("IDTipoApunte") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumDiarioTipoApunte.Manual)
+            r("IDCContable") = If(lado = "D", "600000001", "572000001")
+            r("DescApunte") = "Compra al contado" : r("DH") = lado
+            r("ImpDebeA") = If(lado = "D", 250, 0) : r("ImpHaberA") = If(lado = "H", 250, 0)
+            r("ImpDebeB") = r("ImpDebeA") : r("ImpHaberB") = r("ImpHaberA")
+            r("ImpApunteA") = If(lado = "D", 250, -250) : r("ImpApunteB") = r("ImpApunteA")
+            asiento.Rows.Add(r)
+        Next
+        bo.Update(asiento)
+        Try
+            Dim form As Form = Ayudas.Abrir("MPRC")
+            Ayudas.Control(Of AdvSearch)(form, "FwiEjercicio").Text = "DIA24"
+            Assert.IsEmpty(Ayudas.Responder(Sub() Ayudas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "_Imprimir1").PerformClick(),
+                                            Function(t) DialogResult.OK,
+                                            Sub(f)
+                                                Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(f, "chkComparativo").Checked = True
+                                                Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(f, "cmdAceptar").PerformClick()
+                                            End Sub))
+            Dim filas As DataRow() = Ayudas.Informe().Rows.Cast(Of DataRow)().ToArray()
+            Assert.AreEqual(1, filas.Length)
+            Assert.AreEqual("6", filas(0)("IDCContable"))
+            Assert.AreEqual(150, CDbl(filas(0)("Presup1")), 0.001)
+            Assert.AreEqual(0, CDbl(filas(0)("Saldo1")), 0.001)
+            Assert.AreEqual(200, CDbl(filas(0)("Presup2")), 0.001)
+            Assert.AreEqual(250, CDbl(filas(0)("Saldo2")), 0.001)
+            Assert.AreEqual(50, CDbl(filas(0)("Diferencia2")), 0.001)
+        Finally
+            Dim f As New Filter
+            f.Add(New StringFilterItem("IDEjercicio", "DIA24"))
+            f.Add(New NumberFilterItem("NAsiento", 778))
+            bo.Delete(bo.Filter(f))
+        End Try
     End Sub
 
 End Class
