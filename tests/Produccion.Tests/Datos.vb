@@ -42,6 +42,22 @@ Public Module Datos
         p.Update(dt)
     End Sub
 
+    ''' <summary>Runs the action with a parameter set to a value, and gives the parameter back its value (or none) after it.</summary>
+    Public Sub ConParametro(ByVal id As String, ByVal valor As String, ByVal accion As Action)
+        Dim p As New Cyrinex.Expertis.Business.General.Parametro
+        Dim antes As Object = p.ObtenerPredeterminado(id)
+        Parametro(id, valor)
+        Try
+            accion()
+        Finally
+            If antes Is Nothing Then
+                p.Delete(p.SelOnPrimaryKey(id))
+            Else
+                Parametro(id, CStr(antes))
+            End If
+        End Try
+    End Sub
+
     ''' <summary>The currency EUR (2 decimals, rates 1) as the internal currencies A and B.</summary>
     Public Sub MonedaInterna()
         If New Cyrinex.Expertis.Business.General.Moneda().SelOnPrimaryKey(Moneda).Rows.Count = 0 Then

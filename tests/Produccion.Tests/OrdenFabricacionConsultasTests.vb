@@ -2,8 +2,8 @@
 ' fabricación), each showing the seeded order OF045-0001 (990450) through its own view: the factory
 ' situation, by centre, the orders' progress, the sales orders sent to the factory, the production
 ' reports with their rejected and doubtful parts, the lots given to the components and the real cost;
-' the closing of orders, which closes OF045-0002 (990460), all of it made; and the labels of a report
-' printed again.
+' the closing of orders, which closes OF045-0002 (990460), all of it made, and with the permanent
+' inventory posts the closing of OF073-2; and the labels of a report printed again.
 <TestFixture()> Public Class OrdenFabricacionConsultasTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -136,6 +136,39 @@
         Finally
             ShellSession.CloseForms()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' With the permanent inventory (INVPERMAN) "Cierre de OF" on OF073-2 (9610042), whose report costs 70,
+    ''' posts its closing as the making of products: its work in progress credited against its variation
+    ''' debited, the OFCierre templates' accounts (db/app/seed/70_073_ContabilizacionStocks.sql).
+    ''' </summary>
+    <Test()> Public Sub MntoCierreOFContabilizaElCierreConElInventarioPermanente()
+        ConParametro("INVPERMAN", "1",
+            Sub()
+                Try
+                    Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("MCIERREOF"), Cyrinex.Expertis.Engine.UI.CIMnto)
+                    Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+                    Pantallas.Marcar(form, "NOrden", "OF073-2")
+                    Dim textos As List(Of String) = Pantallas.Accion(form, "Cierre de OF", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+                    CollectionAssert.AreEqual({"Se han cerrado las órdenes seleccionadas."}, textos)
+                Finally
+                    ShellSession.CloseForms()
+                End Try
+            End Sub)
+
+        Dim filtro As New Filter
+        filtro.Add(New StringFilterItem("NDocumento", "OF073-2"))
+        filtro.Add(New NumberFilterItem("IDTipoApunte", CInt(enumDiarioTipoApunte.ElaboracionDeProductos)))
+        Dim asiento As DataTable = New DataEngine().Filter("tbDiarioContable", filtro)
+        Assert.AreEqual(2, asiento.Rows.Count)
+        Dim curso As DataRow = asiento.Select("IDCContable = '330000001'").Single()
+        Dim variacion As DataRow = asiento.Select("IDCContable = '710000001'").Single()
+        Assert.AreEqual("H", curso("DH"))
+        Assert.AreEqual(70.0, CDbl(curso("ImpHaberA")), 0.001)
+        Assert.AreEqual("D", variacion("DH"))
+        Assert.AreEqual(70.0, CDbl(variacion("ImpDebeA")), 0.001)
+        Assert.AreEqual(curso("NAsiento"), variacion("NAsiento"), "one entry")
     End Sub
 
     ''' <summary>

@@ -41,3 +41,15 @@ CREATE OR REPLACE VIEW "vNegEnlaceContableOFControl" AS
       FROM "tbOrdenRuta" r
       JOIN "tbOrdenFabricacion" o ON o."IDOrden" = r."IDOrden"
       LEFT JOIN "tbMaestroCentro" c ON c."IDCentro" = r."IDCentro";
+
+-- A closed order's posting (045 MCIERREOF "Cierre de OF", 081 ProcesoOF.ContabilizacionOFCierre;
+-- PrcContabilizacionOFCierre): the order and its article, the fiscal year of its closing date, the
+-- stock account of its article's family (Cuenta) and what its closing costs (ImpApunteA: the
+-- material, operation, outsourcing and sundry costs the closing stores on it).
+CREATE OR REPLACE VIEW "vNegEnlaceContableOFCierre" AS
+    SELECT o."IDOrden", o."NOrden", o."IDArticulo", e."IDEjercicio", o."FechaFinReal", f."CCStocks" AS "Cuenta",
+           coalesce(o."CosteMatA", 0) + coalesce(o."CosteOpeA", 0) + coalesce(o."CosteExtA", 0) + coalesce(o."CosteVarA", 0) AS "ImpApunteA"
+      FROM "tbOrdenFabricacion" o
+      JOIN "tbMaestroEjercicio" e ON CAST(o."FechaFinReal" AS date) BETWEEN e."FechaDesde" AND e."FechaHasta"
+      LEFT JOIN "tbMaestroArticulo" a ON a."IDArticulo" = o."IDArticulo"
+      LEFT JOIN "tbMaestroFamilia" f ON f."IDTipo" = a."IDTipo" AND f."IDFamilia" = a."IDFamilia";

@@ -100,6 +100,27 @@ INSERT INTO tbordenruta (idordenruta, idorden, secuencia, idoperacion, descopera
                          costeoperacionea)
 VALUES (9610051, 9610041, 10, 'OP073', 'Tapizado', NULL, 1, 4, 4, 7.5);
 
+-- The closing of an order (045 MCIERREOF "Cierre de OF"): its work in progress leaves against its
+-- variation, at what its closing costs, as entries of the making of products (25).
+INSERT INTO tbmaestrotipoapunte (idtipoapunte, desctipoapunte, sistema) VALUES (25, 'Elaboración de productos', true)
+ON CONFLICT DO NOTHING;
+INSERT INTO tbplantillacontabilizacion (idplantilla, tipo, idmetodo, idccontable, dh, descapunte, seleccion) VALUES
+    ('STK073', 'OFCierre', 'CuentaProductoEnCurso', '330000001', 'H', ' Producto en curso', true),
+    ('STK073', 'OFCierre', 'CuentaIngresos', '710000001', 'D', ' Variación', true)
+ON CONFLICT DO NOTHING;
+
+-- An order of 2 chairs, both made, still started, whose report took an hour of machine and two of
+-- labour at the upholstery bench (30 and 20 an hour): its closing costs 70.
+INSERT INTO tbmaestrocentro (idcentro, desccentro, tasaejecuciona, tasamanoobraa) VALUES ('C073', 'Banco de tapizado', 30, 20);
+INSERT INTO tbordenfabricacion (idorden, norden, idarticulo, idalmacen, qfabricar, qfabricada, estado, fechainicio)
+VALUES (9610042, 'OF073-2', 'ART073', 'A4ALM', 2, 2, 3, date_trunc('year', now()) + interval '2 months');
+INSERT INTO tbordenruta (idordenruta, idorden, secuencia, idoperacion, descoperacion, idcentro, tipooperacion, qfabricar, qbuena)
+VALUES (9610052, 9610042, 10, 'OP073', 'Tapizado', 'C073', 0, 2, 2);
+INSERT INTO tbofcontrol (idofcontrol, idorden, norden, idordenruta, secuencia, idarticulo, idcentro, idoperacion,
+                         fechainicio, fechafin, qbuena, tmaquina, thombre)
+VALUES (9610061, 9610042, 'OF073-2', 9610052, 10, 'ART073', 'C073', 'OP073',
+        date_trunc('year', now()) + interval '2 months', date_trunc('year', now()) + interval '2 months', 2, 1, 2);
+
 -- The regularisation of stocks of an inventory closing (014 CINV "Contabilizar Cierre", REGEX): its
 -- entry type (21, which the screen sets) and the variation account of the chairs; the chairs bought
 -- before (10 at 12), posted on their stock account, are the stock it carries to the variation.
