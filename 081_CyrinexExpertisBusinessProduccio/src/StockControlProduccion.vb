@@ -377,6 +377,9 @@ Partial Public Class StockControlProduccion
     End Sub
 
     <Task()> Public Shared Sub CerrarOF(ByVal data As DataControlProduccion, ByVal services As ServiceProvider)
+        ' An order already ended before this report had its closing posted then, as MCIERREOF leaves
+        ' an ended order alone.
+        Dim bTerminada As Boolean = (data.OrdenHeaderRow("Estado") = enumofEstado.Terminada)
         If data.OFCompleta Then
             If data.CerrarOf Then
                 data.OrdenHeaderRow("Estado") = enumofEstado.Terminada
@@ -403,8 +406,10 @@ Partial Public Class StockControlProduccion
             ' Saved again because Grabar ran before the costs were filled.
             BusinessHelper.UpdateTable(data.OrdenHeaderRow.Table)
 
-            Dim cofinfo As New ProcesoOF.DataCOFCierre(CInt(data.OrdenHeaderRow("IDOrden")), CDate(data.OrdenHeaderRow("FechaFinReal")))
-            ProcessServer.ExecuteTask(Of ProcesoOF.DataCOFCierre)(AddressOf ProcesoOF.ContabilizacionOFCierre, cofinfo, services)
+            If Not bTerminada Then
+                Dim cofinfo As New ProcesoOF.DataCOFCierre(CInt(data.OrdenHeaderRow("IDOrden")), CDate(data.OrdenHeaderRow("FechaFinReal")))
+                ProcessServer.ExecuteTask(Of ProcesoOF.DataCOFCierre)(AddressOf ProcesoOF.ContabilizacionOFCierre, cofinfo, services)
+            End If
 
         End If
 

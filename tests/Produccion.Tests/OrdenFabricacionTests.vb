@@ -119,6 +119,29 @@
         Assert.AreEqual(20, CDbl(o("CosteMatA")), 0.0001)
     End Sub
 
+    ''' <summary>
+    ''' With the permanent inventory (INVPERMAN) the report that completes the order posts its closing
+    ''' (its 20 of material) on the OFCierre templates' accounts; a report of the ended order after it
+    ''' posts it no more.
+    ''' </summary>
+    <Test()> Public Sub ElParteQueTerminaLaOrdenContabilizaSuCierreUnaVez()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-6"))
+        ConParametro("INVPERMAN", "1",
+            Sub()
+                Parte(orden("IDOrden"), 10, 10)
+                Parte(orden("IDOrden"), 10, 0, 1)
+            End Sub)
+
+        Dim f As New Filter
+        f.Add(New NumberFilterItem("IDDocumento", orden("IDOrden")))
+        f.Add(New NumberFilterItem("IDTipoApunte", CInt(enumDiarioTipoApunte.ElaboracionDeProductos)))
+        Dim asiento As DataTable = New DataEngine().Filter("tbDiarioContable", f)
+        CollectionAssert.AreEquivalent({"330000001 H 20", "710000001 D 20"},
+            asiento.Rows.Cast(Of DataRow)().Select(Function(r) r("IDCContable") & " " & r("DH") & " " & Math.Abs(CDbl(r("ImpApunteA")))).ToList())
+    End Sub
+
     <Test()> Public Sub BorrarElParteDevuelveElMaterialYSacaElProducto()
         Dim comp As String = Componente(mAlmacen, 100, 2)
         Dim art As String = Fabricado(comp, 3)
