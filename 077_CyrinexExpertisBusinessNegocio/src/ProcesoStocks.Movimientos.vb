@@ -76,6 +76,7 @@ Partial Public Class ProcesoStocks
                 BusinessHelper.UpdateTable(dtSerie)
             End If
         End If
+        Valorar(s, True, Nz(dtAA.Rows(0)("StockFisico"), 0))
         Dim dtMov As DataTable = New HistoricoMovimiento().AddNew
         Dim drMov As DataRow = dtMov.NewRow
         drMov("IDLineaMovimiento") = AdminData.GetAutoNumeric
@@ -256,6 +257,30 @@ Partial Public Class ProcesoStocks
         End If
         Return info
     End Function
+
+    ''' <summary>
+    ''' A movement handed no price (A and B at 0) takes the article's value in the warehouse: an exit
+    ''' the value of the stock it had by the article's criterion (enumtaValoracion: the average of its
+    ''' entries up to the movement's date, first in first out by date or by movement, the last entry's),
+    ''' an entry, and an exit of an article valued at standard, the article's standard prices, which
+    ''' also stand where the valuation gives none.
+    ''' </summary>
+    Private Shared Sub Valorar(ByVal s As StockData, ByVal EsSalida As Boolean, ByVal Stock As Double)
+        If s.PrecioA <> 0 OrElse s.PrecioB <> 0 Then Exit Sub
+        Dim criterio As Integer = enumtaValoracion.taPrecioEstandar
+        If EsSalida Then criterio = Nz(New Articulo().SelOnPrimaryKey(s.Articulo).Rows(0)("CriterioValoracion"), criterio)
+        Dim v As ValoracionPreciosInfo = Nothing
+        Select Case criterio
+            Case enumtaValoracion.taPrecioMedio
+                v = ValoracionPrecioMedio(New DataValoracionPrecioMedio(s.Articulo, s.Almacen, s.FechaDocumento, Date.MinValue), Nothing)
+            Case enumtaValoracion.taPrecioFIFOFecha, enumtaValoracion.taPrecioFIFOMvto, enumtaValoracion.taPrecioUltCompra
+                v = ValoracionFIFO(New DataValoracionFIFO(s.Articulo, s.Almacen, IIf(criterio = enumtaValoracion.taPrecioUltCompra, 0, Stock), _
+                                   IIf(criterio = enumtaValoracion.taPrecioFIFOMvto, BusinessEnum.enumstkValoracionFIFO.stkVFOrdenarPorMvto, BusinessEnum.enumstkValoracionFIFO.stkVFOrdenarPorFecha)), Nothing)
+        End Select
+        If v Is Nothing OrElse (v.PrecioA = 0 AndAlso v.PrecioB = 0) Then v = PrecioPonderado(New DataRow() {}, s.Articulo)
+        s.PrecioA = v.PrecioA
+        s.PrecioB = v.PrecioB
+    End Sub
 
     ''' <summary>Whether the article's type keeps stock (TipoArticulo.GestionStock); an article of no known type does.</summary>
     Private Shared Function GestionaStock(ByVal IDArticulo As String) As Boolean

@@ -73,6 +73,7 @@ Partial Public Class ProcesoStocks
             BusinessHelper.UpdateTable(dtLote)
         End If
 
+        Valorar(s, False, 0)
         Dim dtMov As DataTable = New HistoricoMovimiento().AddNew
         Dim drMov As DataRow = dtMov.NewRow
         drMov("IDLineaMovimiento") = AdminData.GetAutoNumeric
