@@ -133,6 +133,7 @@ Partial Public Class OFControl
             Next
         End If
 
+        Dim consumos As Integer = movimientos.Count
         ' Finished article
         If data.QBuena <> 0 Then
             Dim entradas() As StockData = data.DesglosePT
@@ -183,6 +184,17 @@ Partial Public Class OFControl
         End If
         BusinessHelper.UpdateTable(dtOrden)
         AdminData.CommitTx(True)
+
+        ' With the permanent inventory the materials' movements post as the consumption and the
+        ' article's as the output, as a work report's do (StockControlProduccion.ActualizarStockProduccion).
+        If services.GetService(Of ParametroGeneral)().GestionInventarioPermanente Then
+            Dim inventario As IStockInventarioPermanente = ProcessServer.ExecuteTask(Of ProcesoStocks.DataCreateIStockClass, IStockInventarioPermanente)(AddressOf ProcesoStocks.CreateIStockInventarios, _
+                    New ProcesoStocks.DataCreateIStockClass(InventariosPermanentes.ENSAMBLADO_INV_PERMANENTE_STOCKS, InventariosPermanentes.CLASE_INV_PERMANENTE_STOCKS), services)
+            If Not inventario Is Nothing Then
+                inventario.SincronizarContaSalidaMP(movimientos.GetRange(0, consumos).ToArray, services)
+                inventario.SincronizarContaEntradaPT(movimientos.GetRange(consumos, movimientos.Count - consumos).ToArray, services)
+            End If
+        End If
 
         resultado.Movimientos = movimientos.ToArray
         Return resultado

@@ -20,6 +20,16 @@
         Return CDbl(New ArticuloAlmacen().SelOnPrimaryKey(articulo, "A4ALM").Rows(0)("StockFisico"))
     End Function
 
+    ''' <summary>Gives the article a standard price; the one it had.</summary>
+    Private Shared Function PrecioEstandar(ByVal articulo As String, ByVal precio As Object) As Object
+        Dim art As New Articulo
+        Dim dt As DataTable = art.SelOnPrimaryKey(articulo)
+        Dim antes As Object = dt.Rows(0)("PrecioEstandarA")
+        dt.Rows(0)("PrecioEstandarA") = precio
+        art.Update(dt)
+        Return antes
+    End Function
+
     Private Shared Function Consumida() As Double
         Return CDbl(New OrdenEstructura().SelOnPrimaryKey(IDMaterial).Rows(0)("QConsumida"))
     End Function
@@ -34,6 +44,7 @@
             Dim tapas As Double = Stock("P045-TAPA")
             Dim mesas As Double = Stock("P045-MESA")
             Dim consumido As Double = Consumida()
+            Dim fabricada As Double = CDbl(New OrdenFabricacion().SelOnPrimaryKey(IDOrden).Rows(0)("QFabricada"))
 
             ' 2 good tables: the top line is saved with 2 * 1 * 1.05 to discount.
             Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "ntbBuenas").Value = 2
@@ -43,17 +54,73 @@
             Dim textos As List(Of String) = Pantallas.Accion(form, "Actualizar OF. completa", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
 
             Dim orden As DataRow = New OrdenFabricacion().SelOnPrimaryKey(IDOrden).Rows(0)
-            Assert.AreEqual(2, CDbl(orden("QFabricada")), String.Join(" | ", textos))
+            Assert.AreEqual(fabricada + 2, CDbl(orden("QFabricada")), String.Join(" | ", textos))
             Assert.AreEqual(consumido + 2.1, Consumida(), 0.0001, "the tops consumed")
             Assert.AreEqual(tapas - 2.1, Stock("P045-TAPA"), 0.0001, "left the warehouse")
             Assert.AreEqual(mesas + 2, Stock("P045-MESA"), 0.0001, "and the tables entered it")
             Dim partes As DataTable = New OFControl().Filter(New NumberFilterItem("IDOrden", IDOrden))
-            Dim completa As DataRow = partes.Select("ControlOFCompleta = true").Single()
+            Dim completa As DataRow = partes.Select("ControlOFCompleta = true", "IDOFControl DESC")(0)
             Assert.AreEqual(2, CDbl(completa("QBuena")))
             Dim lineas As DataTable = New OFControlEstructura().Filter(New NumberFilterItem("IDOFControl", completa("IDOFControl")))
             CollectionAssert.AreEquivalent({-2.1, 2.0}, lineas.Rows.Cast(Of DataRow)().Select(Function(r) Math.Round(CDbl(r("QMovimiento")), 4)).ToList())
             Assert.IsTrue(lineas.Rows.Cast(Of DataRow)().All(Function(r) Not IsDBNull(r("IDLineaMovimiento"))), "each line keeps its movement")
         Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' With the permanent inventory (INVPERMAN) and the articles priced (standard: the top 10, the table
+    ''' 30), the complete report of 2 tables writes the tops' exit and the tables' entry at those prices
+    ''' (the stock code values a movement handed none) and posts them: the consumption of 2.1 tops (21)
+    ''' and the output of 2 tables (60), each on the stock account (MovtoOutput, 300000001) against the
+    ''' variation of stocks (610000001; db/app/seed/70_073_ContabilizacionStocks.sql).
+    ''' </summary>
+    <Test()> Public Sub MntCtlProdOFCompletaContabilizaSusMovimientosValoradosConElInventarioPermanente()
+        Dim p As New Parametro
+        Dim antes As Object = p.ObtenerPredeterminado("INVPERMAN")
+        Dim param As DataTable = p.SelOnPrimaryKey("INVPERMAN")
+        If param.Rows.Count = 0 Then
+            param = p.AddNew()
+            param.Rows.Add(param.NewRow())
+            param.Rows(0)("IDParametro") = "INVPERMAN"
+        End If
+        param.Rows(0)("Valor") = "1"
+        p.Update(param)
+        Dim tapa As Object = PrecioEstandar("P045-TAPA", 10)
+        Dim mesa As Object = PrecioEstandar("P045-MESA", 30)
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MCTLPRODOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDOrden}))
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "ntbBuenas").Value = 2
+            Pantallas.Accion(form, "Actualizar cantidad a descontar", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Actualizar OF. completa", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+
+            Dim parte As DataRow = New OFControl().Filter(New NumberFilterItem("IDOrden", IDOrden), "IDOFControl DESC").Rows(0)
+            Dim lineas As Object() = New OFControlEstructura().Filter(New NumberFilterItem("IDOFControl", parte("IDOFControl"))).Rows.Cast(Of DataRow)().Select(Function(r) r("IDLineaMovimiento")).ToArray()
+            Dim movimientos As DataTable = New HistoricoMovimiento().Filter(New InListFilterItem("IDLineaMovimiento", lineas, FilterType.Numeric))
+            Dim tapas As DataRow = movimientos.Select("IDArticulo = 'P045-TAPA'").Single()
+            Dim mesas As DataRow = movimientos.Select("IDArticulo = 'P045-MESA'").Single()
+            Assert.AreEqual(10, CDbl(tapas("PrecioA")), 0.0001, String.Join(" | ", textos))
+            Assert.AreEqual(30, CDbl(mesas("PrecioA")), 0.0001)
+
+            Dim apuntes As DataTable = New DataEngine().Filter("tbDiarioContable", New InListFilterItem("IDDocumento", lineas, FilterType.Numeric))
+            Dim consumo As DataRow() = apuntes.Select("IDDocumento = " & tapas("IDLineaMovimiento"), "DH")
+            Dim salida As DataRow() = apuntes.Select("IDDocumento = " & mesas("IDLineaMovimiento"), "DH")
+            CollectionAssert.AreEqual({"610000001 D 21", "300000001 H 21"}, consumo.Select(Function(r) r("IDCContable") & " " & r("DH") & " " & Math.Round(CDbl(r("ImpDebeA")) + CDbl(r("ImpHaberA")), 2)).ToList())
+            CollectionAssert.AreEqual({"300000001 D 60", "610000001 H 60"}, salida.Select(Function(r) r("IDCContable") & " " & r("DH") & " " & Math.Round(CDbl(r("ImpDebeA")) + CDbl(r("ImpHaberA")), 2)).ToList())
+            Assert.AreEqual(1, consumo.Select(Function(r) r("NAsiento")).Distinct().Count(), "the consumption is one entry")
+            Assert.AreEqual(1, salida.Select(Function(r) r("NAsiento")).Distinct().Count(), "the output is one entry")
+        Finally
+            param = p.SelOnPrimaryKey("INVPERMAN")
+            If antes Is Nothing Then
+                p.Delete(param)
+            Else
+                param.Rows(0)("Valor") = antes
+                p.Update(param)
+            End If
+            PrecioEstandar("P045-TAPA", tapa)
+            PrecioEstandar("P045-MESA", mesa)
             ShellSession.CloseForms()
         End Try
     End Sub
