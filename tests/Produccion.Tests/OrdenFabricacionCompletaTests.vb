@@ -77,31 +77,24 @@
     ''' variation of stocks (610000001; db/app/seed/70_073_ContabilizacionStocks.sql).
     ''' </summary>
     <Test()> Public Sub MntCtlProdOFCompletaContabilizaSusMovimientosValoradosConElInventarioPermanente()
-        Dim p As New Parametro
-        Dim antes As Object = p.ObtenerPredeterminado("INVPERMAN")
-        Dim param As DataTable = p.SelOnPrimaryKey("INVPERMAN")
-        If param.Rows.Count = 0 Then
-            param = p.AddNew()
-            param.Rows.Add(param.NewRow())
-            param.Rows(0)("IDParametro") = "INVPERMAN"
-        End If
-        param.Rows(0)("Valor") = "1"
-        p.Update(param)
         Dim tapa As Object = PrecioEstandar("P045-TAPA", 10)
         Dim mesa As Object = PrecioEstandar("P045-MESA", 30)
         Try
-            Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MCTLPRODOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
-            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDOrden}))
-            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "ntbBuenas").Value = 2
-            Pantallas.Accion(form, "Actualizar cantidad a descontar", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
-            Dim textos As List(Of String) = Pantallas.Accion(form, "Actualizar OF. completa", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+            ConParametro("INVPERMAN", "1",
+                Sub()
+                    Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MCTLPRODOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+                    Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDOrden}))
+                    Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "ntbBuenas").Value = 2
+                    Pantallas.Accion(form, "Actualizar cantidad a descontar", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+                    Pantallas.Accion(form, "Actualizar OF. completa", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+                End Sub)
 
             Dim parte As DataRow = New OFControl().Filter(New NumberFilterItem("IDOrden", IDOrden), "IDOFControl DESC").Rows(0)
             Dim lineas As Object() = New OFControlEstructura().Filter(New NumberFilterItem("IDOFControl", parte("IDOFControl"))).Rows.Cast(Of DataRow)().Select(Function(r) r("IDLineaMovimiento")).ToArray()
             Dim movimientos As DataTable = New HistoricoMovimiento().Filter(New InListFilterItem("IDLineaMovimiento", lineas, FilterType.Numeric))
             Dim tapas As DataRow = movimientos.Select("IDArticulo = 'P045-TAPA'").Single()
             Dim mesas As DataRow = movimientos.Select("IDArticulo = 'P045-MESA'").Single()
-            Assert.AreEqual(10, CDbl(tapas("PrecioA")), 0.0001, String.Join(" | ", textos))
+            Assert.AreEqual(10, CDbl(tapas("PrecioA")), 0.0001)
             Assert.AreEqual(30, CDbl(mesas("PrecioA")), 0.0001)
 
             Dim apuntes As DataTable = New DataEngine().Filter("tbDiarioContable", New InListFilterItem("IDDocumento", lineas, FilterType.Numeric))
@@ -112,13 +105,6 @@
             Assert.AreEqual(1, consumo.Select(Function(r) r("NAsiento")).Distinct().Count(), "the consumption is one entry")
             Assert.AreEqual(1, salida.Select(Function(r) r("NAsiento")).Distinct().Count(), "the output is one entry")
         Finally
-            param = p.SelOnPrimaryKey("INVPERMAN")
-            If antes Is Nothing Then
-                p.Delete(param)
-            Else
-                param.Rows(0)("Valor") = antes
-                p.Update(param)
-            End If
             PrecioEstandar("P045-TAPA", tapa)
             PrecioEstandar("P045-MESA", mesa)
             ShellSession.CloseForms()
