@@ -173,7 +173,9 @@
         f.Add(New NumberFilterItem("IDTipoApunte", 21))
         Dim diario As New Cyrinex.Expertis.Business.Financiero.DiarioContable
         Try
-            Assert.AreEqual(New String() {"Proceso finalizado."}, Ayudas.Accion(regex, "Contabilizar Cierre", Function(t As String) DialogResult.OK).ToArray())
+            ' A stock account posted only after October (a work report's stock, today, with the permanent
+            ' inventory) comes with 0 and 0: the screen asks before leaving it out.
+            Assert.AreEqual(New String() {"Proceso finalizado."}, Ayudas.Accion(regex, "Contabilizar Cierre", Function(t As String) DialogResult.Yes).Where(Function(t) Not t.StartsWith("Los registros con Existencias Iniciales y Finales a 0")).ToArray())
             Dim asiento As DataTable = diario.Filter(f)
             Assert.AreEqual(4, asiento.Rows.Count)
             Assert.AreEqual(1, asiento.AsEnumerable().Select(Function(r) CInt(r("NAsiento"))).Distinct().Count())
