@@ -108,11 +108,14 @@ Public Class PrcContabilizacionMovtoStocks
                     Dim fAcumulado As New Filter
                     fAcumulado.Add(New StringFilterItem("IDArticulo", dr("IDArticulo")))
                     fAcumulado.Add(New StringFilterItem("IDAlmacen", dr("IDAlmacen")))
-                    ' Only strictly earlier dates count, so other lines on the same date are
-                    ' not taken as the previous balance. With no earlier line the previous
-                    ' balance is 0.
-                    fAcumulado.Add(New DateFilterItem("FechaDocumento", FilterOperator.LessThan, fecha))
-                    fAcumulado.Add(New NumberFilterItem("IDLineaMovimiento", FilterOperator.NotEqual, dr("IDLineaMovimiento")))
+                    ' The previous balance is the one on the line just before this one, in the
+                    ' order the running stock is summed (date, then line). With no earlier line
+                    ' the previous balance is 0.
+                    fAcumulado.Add(New DateFilterItem("FechaDocumento", FilterOperator.LessThanOrEqual, fecha))
+                    Dim fAnterior As New Filter(FilterUnionOperator.Or)
+                    fAnterior.Add(New DateFilterItem("FechaDocumento", FilterOperator.LessThan, fecha))
+                    fAnterior.Add(New NumberFilterItem("IDLineaMovimiento", FilterOperator.LessThan, dr("IDLineaMovimiento")))
+                    fAcumulado.Add(fAnterior)
                     Dim dtAcumulado As DataTable = mDBEngine.Filter("vFrmCIValoracionAlmacenFecha", fAcumulado, "TOP 1 *", "FechaDocumento DESC, IDLineaMovimiento DESC")
                     Dim AbsAnt As Double = 0
                     If dtAcumulado.Rows.Count > 0 Then

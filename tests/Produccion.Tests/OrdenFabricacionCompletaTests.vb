@@ -112,6 +112,39 @@
     End Sub
 
     ''' <summary>
+    ''' Two complete reports of one day with the permanent inventory (the table's standard price 45), of 3
+    ''' tables and then of 1: each output is posted on the stock account by its own tables, 135 and then
+    ''' 45, not with the day's earlier entries again.
+    ''' </summary>
+    <Test()> Public Sub UnSegundoParteCompletoDelDiaContabilizaSoloSusMesas()
+        Dim tapa As Object = PrecioEstandar("P045-TAPA", 12)
+        Dim mesa As Object = PrecioEstandar("P045-MESA", 45)
+        Dim salidas As New List(Of String)
+        Try
+            ConParametro("INVPERMAN", "1",
+                Sub()
+                    Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MCTLPRODOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+                    For Each buenas As Integer In {3, 1}
+                        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDOrden}))
+                        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "ntbBuenas").Value = buenas
+                        Pantallas.Accion(form, "Actualizar cantidad a descontar", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+                        Pantallas.Accion(form, "Actualizar OF. completa", Function(f As System.Windows.Forms.Form, texto As String) System.Windows.Forms.DialogResult.OK)
+                        Dim parte As DataRow = New OFControl().Filter(New NumberFilterItem("IDOrden", IDOrden), "IDOFControl DESC").Rows(0)
+                        Dim lineas As Object() = New OFControlEstructura().Filter(New NumberFilterItem("IDOFControl", parte("IDOFControl"))).Rows.Cast(Of DataRow)().Select(Function(r) r("IDLineaMovimiento")).ToArray()
+                        Dim entrada As DataRow = New HistoricoMovimiento().Filter(New InListFilterItem("IDLineaMovimiento", lineas, FilterType.Numeric)).Select("IDArticulo = 'P045-MESA'").Single()
+                        Dim apunte As DataRow = New DataEngine().Filter("tbDiarioContable", New NumberFilterItem("IDDocumento", entrada("IDLineaMovimiento"))).Select("DH = 'D'").Single()
+                        salidas.Add(apunte("IDCContable") & " " & Math.Round(CDbl(apunte("ImpDebeA")), 2))
+                    Next
+                End Sub)
+            CollectionAssert.AreEqual({"300000001 135", "300000001 45"}, salidas)
+        Finally
+            PrecioEstandar("P045-TAPA", tapa)
+            PrecioEstandar("P045-MESA", mesa)
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' "Reimprimir etiquetas" of OF045-0001 (990450): its selection of work reports (the view
     ''' vRptEtiquetasEmpaquetado) shows the report 990454, whose 5 good tables at 2 a box make labels of 2, 2 and 1.
     ''' </summary>
