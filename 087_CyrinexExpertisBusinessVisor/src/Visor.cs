@@ -207,17 +207,20 @@ namespace Cyrinex.Expertis.Business.Visor {
             DataRow[] tempForEachVar = resultTable.Select();
             for (I = 0; I < tempForEachVar.Length; I++) {
                 CurRow = tempForEachVar[I];
-                // Rows are grouped by change of IDCentro, so a new CentroSrz starts only when the
-                // value differs from the previous row. The query has no ORDER BY, so rows for one
-                // centre that are not contiguous produce duplicate entries for that centre in the
-                // result.
+                // When IDCentro differs from the previous row, the CentroSrz already built for
+                // that id is reused if there is one; otherwise a new one starts. The query has no
+                // ORDER BY, so rows for one centre need not be contiguous.
                 if (Operators.ConditionalCompareObjectNotEqual(Query, CurRow["IDCentro"], true)) {
                     Query = Conversions.ToString(CurRow["IDCentro"]);
-                    newCenter = new CentroSrz(Query);
-                    // The array grows by one element per new centre, copying the existing entries
-                    // each time.
-                    arrayCentros = (CentroSrz[])Utils.CopyArray((Array)arrayCentros, (Array)new CentroSrz[(arrayCentros.Length + 1)]);
-                    arrayCentros[arrayCentros.Length - 1] = newCenter;
+                    string curId = Query;
+                    newCenter = Array.Find(arrayCentros, c => Operators.CompareString(c.IDCentro, curId, true) == 0);
+                    if (newCenter == null) {
+                        newCenter = new CentroSrz(Query);
+                        // The array grows by one element per new centre, copying the existing entries
+                        // each time.
+                        arrayCentros = (CentroSrz[])Utils.CopyArray((Array)arrayCentros, (Array)new CentroSrz[(arrayCentros.Length + 1)]);
+                        arrayCentros[arrayCentros.Length - 1] = newCenter;
+                    }
                 }
 
                 DateTime curDate = Conversions.ToDate(CurRow["Fecha"]);
