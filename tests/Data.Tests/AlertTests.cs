@@ -110,5 +110,59 @@ namespace Data.Tests
             Assert.AreEqual(TestSession.Token.UserID, messages[0].IdUsuario);
             StringAssert.Contains(matching, messages[0].IdRecord);
         }
+
+        [Test]
+        public void AnInsertedRowLeavesTheMessageOfAnAlertThatShowsTheEntitysPreviousValues()
+        {
+            // A message that shows the previous value of a field of the entity's own table: an
+            // inserted row has none, so its placeholder is left empty.
+            string mark = "Alerta " + Guid.NewGuid().ToString("N").Substring(0, 6);
+            var alert = new Alert
+            {
+                IdAlert = Guid.NewGuid(),
+                Description = "Tipo de artículo con su descripción anterior",
+                AlertType = (int)AlertType.Message,
+                ActionTrigger = (int)AlertTrigger.Insert,
+                IdEntidad = TipoArticuloEntity,
+                Recipient = "admin",
+                FilterFrom = Xml(new AlertFromElement { Tables = new[] { new AlertTableElement { Name = Table, Alias = Table, IsMainEntityTable = true } } }),
+                FilterWhere = Xml(new AlertConditionsElement
+                {
+                    UnionOperator = ConditionUnionOperator.And,
+                    Conditions = new[] { new AlertConditionElement { Table = Table, Field = "DescTipo", Operator = "=", Value = "'" + mark + "'" } }
+                }),
+                MessageText = "Tipo <%=AFTER." + Table + ".IDTipo%>, antes <%=BEFORE." + Table + ".DescTipo%>",
+                MessageComposer = Xml(new AlertMessageComposerElement
+                {
+                    Tables = new[]
+                    {
+                        new AlertTableElement
+                        {
+                            Name = Table, Alias = Table, IsMainEntityTable = true,
+                            Fields = new[] { new AlertFieldElement { Name = "IDTipo", IsSelectedAfter = true }, new AlertFieldElement { Name = "DescTipo", IsSelectedBefore = true } }
+                        }
+                    }
+                })
+            };
+            using (TestSession.EnterCall())
+            {
+                AdminData.SetData(alert, true);
+                AdminData.CommitTx(true);
+            }
+            new CacheManager().ResetCache(CacheType.Alerts, ServerLocation.LocalHost);
+
+            string matching = AddTipo(new TipoArticulo(), mark);
+
+            AlertMessage[] messages = new AlertMessage[0];
+            for (int wait = 0; wait < 100 && messages.Length == 0; wait++)
+            {
+                Thread.Sleep(100);
+                using (TestSession.EnterCall())
+                    messages = AdminData.GetListOf<AlertMessage>(new GuidFilterItem("IdAlert", alert.IdAlert), null, true).ToArray();
+            }
+
+            Assert.AreEqual(1, messages.Length, "the alert's message");
+            Assert.AreEqual("Tipo " + matching + ", antes ", messages[0].Message);
+        }
     }
 }

@@ -34,8 +34,8 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
             var t = DateTime.Now;
             // The minute of day ranges from 0 to 1439, e.g. 14:30 gives 870. Rules only fire when
             // this matches exactly, so a run that skips a minute misses those rules. The hour and
-            // the minute come from two separate reads of the clock.
-            var minuteOfDay = (t.Hour * 60) + DateTime.Now.Minute;
+            // the minute come from a single read of the clock.
+            var minuteOfDay = (t.Hour * 60) + t.Minute;
 
             var filter =
                 new NumberFilterItem("ActionTrigger", (int)AlertTrigger.Time) &
@@ -477,38 +477,42 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
 
             try
             {
-                var mailMessage = new MailMessage();
-                var appConfig = AdminData.GetAppConfig();
+                using (var mailMessage = new MailMessage())
+                {
+                    var appConfig = AdminData.GetAppConfig();
 
-                mailMessage.To.Add(string.Join(", ", recipients));
-                mailMessage.From = new MailAddress(appConfig.AlertEmailFrom);
-                mailMessage.Subject = subject;
-                mailMessage.IsBodyHtml = true;
-                const string body = @"<body style=""font-family:'Microsoft Sans Serif'; font-size:10pt"">
+                    mailMessage.To.Add(string.Join(", ", recipients));
+                    mailMessage.From = new MailAddress(appConfig.AlertEmailFrom);
+                    mailMessage.Subject = subject;
+                    mailMessage.IsBodyHtml = true;
+                    const string body = @"<body style=""font-family:'Microsoft Sans Serif'; font-size:10pt"">
 <p>{0}</p>
 </body>";
-                // The text is HTML-encoded before CRLF is turned into paragraph breaks, so the
-                // inserted tags are the only markup in the body.
-                mailMessage.Body = string.Format(body, System.Net.WebUtility.HtmlEncode(message).Replace("\r\n", "</p><p>"));
+                    // The text is HTML-encoded before CRLF is turned into paragraph breaks, so the
+                    // inserted tags are the only markup in the body.
+                    mailMessage.Body = string.Format(body, System.Net.WebUtility.HtmlEncode(message).Replace("\r\n", "</p><p>"));
 
-                // Port 0 in configuration means the SMTP default of 25.
-                if (appConfig.MailServerPort == 0)
-                {
-                    appConfig.MailServerPort = 25;
-                }
-
-                // Without a configured mail server the message is built but not sent, and no error
-                // is raised.
-                if (!string.IsNullOrEmpty(appConfig.MailServer))
-                {
-                    var smtp = new SmtpClient(appConfig.MailServer, appConfig.MailServerPort);
-                    if (!string.IsNullOrEmpty(appConfig.MailServerUser))
+                    // Port 0 in configuration means the SMTP default of 25.
+                    if (appConfig.MailServerPort == 0)
                     {
-                        smtp.Credentials = new System.Net.NetworkCredential(appConfig.MailServerUser, appConfig.MailServerPassword);
+                        appConfig.MailServerPort = 25;
                     }
 
-                    smtp.EnableSsl = appConfig.MailServerSSL;
-                    smtp.Send(mailMessage);
+                    // Without a configured mail server the message is built but not sent, and no error
+                    // is raised.
+                    if (!string.IsNullOrEmpty(appConfig.MailServer))
+                    {
+                        using (var smtp = new SmtpClient(appConfig.MailServer, appConfig.MailServerPort))
+                        {
+                            if (!string.IsNullOrEmpty(appConfig.MailServerUser))
+                            {
+                                smtp.Credentials = new System.Net.NetworkCredential(appConfig.MailServerUser, appConfig.MailServerPassword);
+                            }
+
+                            smtp.EnableSsl = appConfig.MailServerSSL;
+                            smtp.Send(mailMessage);
+                        }
+                    }
                 }
             }
             catch (Exception smtpException)
@@ -630,7 +634,7 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 {
                     // For an inserted row the Original version does not exist, so this prints the
                     // sentinel's null text through Format.
-                    message = message.Replace($"<%=BEFORE.{beforeField.Alias}.{beforeField.Name}%>", Format(matchedRow.Row[beforeField.Name, DataRowVersion.Original]));
+                    message = message.Replace($"<%=BEFORE.{beforeField.Alias}.{beforeField.Name}%>", Format(matchedRow[beforeField.Name, DataRowVersion.Original]));
                 }
             }
 
@@ -650,11 +654,11 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 return null;
             }
 
-            // This second projection is built from tables, not from tablesMany, and the Union
-            // removes the duplicate entries it yields.
+            // This second projection is built from tablesMany, and the Union removes any duplicate
+            // entries it yields.
             if (tablesMany != null)
             {
-                var originalFieldsMany = tables.SelectMany(table => Utils.EmptyIfNull(table.Fields), (table, field) => new {table, field})
+                var originalFieldsMany = tablesMany.SelectMany(table => Utils.EmptyIfNull(table.Fields), (table, field) => new {table, field})
                                                .Where(c => c.field.IsSelectedAfter)
                                                .Select(c => c.table.Alias + "." + c.field.Name + " " + GetFieldAlias(c.table.Alias, c.field.Name));
 
@@ -766,8 +770,8 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
                 case "Boolean":
                     return Convert.ToBoolean(value) ? "Verdadero" : "Falso";
                 case "DateTime":
-                    // Uses the 12-hour hour format without AM/PM, so 14:30 prints as 02:30.
-                    return ((DateTime)value).ToString("dd/MM/yyyy hh:mm");
+                    // Uses the 24-hour hour format, so 14:30 prints as 14:30.
+                    return ((DateTime)value).ToString("dd/MM/yyyy HH:mm");
                 default:
                     return value.ToString();
             }
