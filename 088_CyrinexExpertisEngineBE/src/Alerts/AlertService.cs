@@ -25,10 +25,14 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
       {
         // Lazy load without a lock around the null check, so two threads can both reload; each
         // assignment replaces the list whole.
-        if (s_AlertCache == null)
+        List<Cyrinex.Expertis.Engine.SystemDataObjects.Alert> cache = s_AlertCache;
+        while (cache == null)
+        {
           SetAlertCache();
+          cache = s_AlertCache;
+        }
 
-        return s_AlertCache;
+        return cache;
       }
     }
 
@@ -295,12 +299,14 @@ namespace Cyrinex.Expertis.Engine.BE.Alerts
             lastTableElement = tablesMany[nTablesMany];
           }
           else
+          {
             SerializeJoinTables(tablesMany[nTablesMany - 1], tablesMany[nTablesMany], from);
+            lastTableElement = tablesMany[nTablesMany];
+          }
         }
       }
 
-      // The first main table is joined to the first many-table, not the last one appended, because
-      // lastTableElement is only set on index 0.
+      // The first main table is joined to the last many-table appended.
       if (lastTableElement != null)
         SerializeJoinTables(lastTableElement, tables[0], from);
 
