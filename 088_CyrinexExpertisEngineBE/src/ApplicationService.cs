@@ -564,7 +564,7 @@ namespace Cyrinex.Expertis.Engine.BE
         {
             return new ExpertisFile
                        {
-                           FileType = ExpertisFileType.Assembly,
+                           FileType = ExpertisFileType.Image,
                            Name = iconFileInfo.Name,
                            Content = Global.ReadBytesFromFile(iconFileInfo.FullName),
                            CreationTimeUtc = iconFileInfo.CreationTimeUtc,
@@ -624,7 +624,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 string assemblyNamePath = Path.Combine(assemblyFolder, assemblyName);
                 var fileInfo = new FileInfo(assemblyNamePath);
 
-                if (fileInfo.Exists)
+                if (fileInfo.Exists && IsInsideFolder(assemblyNamePath, assemblyFolder))
                 {
                     byte[] assemblyBytes = Global.ReadBytesFromFile(fileInfo.FullName);
                     var assemblyInfo = new ExpertisFile
@@ -1454,7 +1454,7 @@ namespace Cyrinex.Expertis.Engine.BE
         {
             string reportFile = Path.Combine(GetReportPath(), reportName);
 
-            if (File.Exists(reportFile))
+            if (File.Exists(reportFile) && IsInsideFolder(reportFile, GetReportPath()))
             {
                 return File.ReadAllBytes(reportFile);
             }
@@ -1869,7 +1869,7 @@ namespace Cyrinex.Expertis.Engine.BE
             string assemblyNamePath = Path.Combine(Global.GetServerAppPath(), assemblyDownload);
             var fileInfo = new FileInfo(assemblyNamePath);
 
-            if (fileInfo.Exists)
+            if (fileInfo.Exists && IsInsideFolder(assemblyNamePath, Global.GetServerAppPath()))
             {
                 return new ExpertisFile
                 {
@@ -2204,6 +2204,8 @@ namespace Cyrinex.Expertis.Engine.BE
         public IList<ProcessInfo> GetMachineProcessInfo()
         {
             string machineName = Environment.MachineName;
+            lock ((object)_runningProcessesDictionary)
+            {
             return _runningProcessesDictionary.Values.Where(processData => processData.Context.TokenInfo != null).
                                             Select(processData => new ProcessInfo()
                                             {
@@ -2215,12 +2217,17 @@ namespace Cyrinex.Expertis.Engine.BE
                                                 StartTime = processData.StartTime,
                                                 ClientName = processData.Context.TokenInfo.Machine
                                             }).ToList();
+            }
         }
 
         public void AbortProcess(Guid processId, TokenInfo token)
         {
             ProcessThreadData threadData = null;
-            if (_runningProcessesDictionary.TryGetValue(processId, out threadData))
+            lock ((object)_runningProcessesDictionary)
+            {
+                _runningProcessesDictionary.TryGetValue(processId, out threadData);
+            }
+            if (threadData != null)
             {
                 threadData.Thread.Abort(token);
             }
