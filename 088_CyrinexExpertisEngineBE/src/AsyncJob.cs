@@ -12,23 +12,25 @@ namespace Cyrinex.Expertis.Engine.BE
         private Thread _th = null;
         /// <summary>
         /// When true, Start hands the job to the thread pool instead of creating a dedicated
-        /// thread; PrivateStart then records the pool thread so IsAlive and WaitForEnd can see it.
+        /// thread; an event set when the pooled job ends lets IsAlive and WaitForEnd see it.
         /// </summary>
         public bool Queued = false;
         private Guid m_Token;
+        private ManualResetEvent _queuedDone = null;
         protected abstract void TheJob();
 
         public void Start()
         {
             // A second Start while the job is still running does nothing, so the job never runs
             // twice at once on the same instance.
-            if (_th == null || !_th.IsAlive)
+            if ((_th == null || !_th.IsAlive) && (_queuedDone == null || _queuedDone.WaitOne(0, false)))
             {
                 if (Queued)
                 {
-                    // Until the pool thread reaches PrivateStart, _th stays null or holds a
-                    // finished thread, so IsAlive returns false and WaitForEnd returns at once.
-                    ThreadPool.QueueUserWorkItem(QueuePrivateStart);
+                    // The event is created before the job is queued, so IsAlive and WaitForEnd
+                    // see the job from this point until it ends.
+                    _queuedDone = new ManualResetEvent(false);
+                    ThreadPool.QueueUserWorkItem(QueuePrivateStart, _queuedDone);
                     return;
                 }
 
@@ -40,6 +42,7 @@ namespace Cyrinex.Expertis.Engine.BE
 
         public void WaitForEnd()
         {
+            if (_queuedDone != null) _queuedDone.WaitOne();
             if (_th != null && _th.IsAlive)
             {
                 _th.Join();
@@ -52,7 +55,6 @@ namespace Cyrinex.Expertis.Engine.BE
         /// </summary>
         private void PrivateStart()
         {
-            if (Queued) { _th = Thread.CurrentThread;}
 
             // Any exception from TheJob is swallowed, so a failed job never reaches the caller;
             // the logout in finally still runs.
@@ -86,12 +88,13 @@ namespace Cyrinex.Expertis.Engine.BE
 
         private void QueuePrivateStart(object obj)
         {
-            PrivateStart();
+            try { PrivateStart(); }
+            finally { ((ManualResetEvent)obj).Set(); }
         }
 
         public bool IsAlive()
         {
-            return _th != null ? _th.IsAlive : false;
+            return (_th != null ? _th.IsAlive : false) || (_queuedDone != null && !_queuedDone.WaitOne(0, false));
         }
     }
 
