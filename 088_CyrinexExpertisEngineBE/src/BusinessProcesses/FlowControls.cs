@@ -48,7 +48,7 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
         /// <summary>
         /// Without an enumerate delegate the input is looped over directly and must implement
         /// IEnumerable. A non-enumerable input throws ArgumentException. A null input with no
-        /// delegate gives back null.
+        /// delegate gives back an empty collection.
         /// </summary>
         private System.Collections.IEnumerable Enumerate(object data, ServiceProvider services)
         {
@@ -70,7 +70,7 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
             {
                 return (System.Collections.IEnumerable)m_enumerateTask((TIn)data, services);
             }
-            return null;
+            return new object[0];
         }
 
         /// <summary>
@@ -199,7 +199,7 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses
             {
                 return (System.Collections.IEnumerable)m_enumerateTask(data, services);
             }
-            return null;
+            return new object[0];
         }
 
         public override object Execute(object data, ServiceProvider services)
