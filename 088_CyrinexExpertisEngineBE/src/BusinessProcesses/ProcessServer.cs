@@ -148,6 +148,7 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses {
             } while (changesCount > taskChanges.Count);
             // Eliminar las tareas que han sido deshabilitadas.
             tasksToRemove.ForEach(t => processTasks.Remove(t));
+            processTasks.RemoveAll(t => t == null);
         }
 
         private static void ConfigureProcessTasks(Process processInstance) {
@@ -317,13 +318,15 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses {
 
         internal static Dictionary<string, ProcessData> ProcessesData {
             get {
-                if (s_ProcessesData == null) {
-                    s_ProcessesData = new Dictionary<string, ProcessData>(StringComparer.InvariantCultureIgnoreCase);
+                Dictionary<string, ProcessData> processesData = s_ProcessesData;
+                if (processesData == null) {
+                    processesData = new Dictionary<string, ProcessData>(StringComparer.InvariantCultureIgnoreCase);
                     // Duplicate ProcessIDs, including ones that differ only in case, make
-                    // Dictionary.Add throw and leave the cache half loaded.
-                    AdminData.GetListOf<ProcessData>(true).ForEach(process => s_ProcessesData.Add(process.ProcessID, process));
+                    // Dictionary.Add throw before the cache is published.
+                    AdminData.GetListOf<ProcessData>(true).ForEach(process => processesData.Add(process.ProcessID, process));
+                    s_ProcessesData = processesData;
                 }
-                return s_ProcessesData;
+                return processesData;
             }
         }
         internal static Dictionary<Guid, FlowControlType> FlowControlTaskTypesData {
@@ -345,8 +348,8 @@ namespace Cyrinex.Expertis.Engine.BE.BusinessProcesses {
             ITask task = null;
             ProcessData processData = GetProcessData(processTask.TaskID);
             if (processData != null && !processData.Disabled) {
-                // A missing or disabled task configuration yields null, which is then inserted
-                // into the task list as is.
+                // A missing or disabled task configuration yields null, which is dropped from
+                // the task list once the changes are applied.
                 if (processTask.FlowControlTypeID == null)
                     task = CreateSimpleTask(processData);
                 else {
