@@ -683,7 +683,7 @@ namespace Cyrinex.Expertis.Engine.BE
             // Logs one record when data exists, otherwise zero. On an empty GoTo, the key values
             // are taken from the navigation data instead, so the audit shows what was searched
             // for.
-            if (data.Rows.Count > 0)
+            if (data != null && data.Rows.Count > 0)
             {
                 numRegs = 1;
             }
