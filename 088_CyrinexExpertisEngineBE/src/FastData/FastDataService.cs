@@ -114,14 +114,25 @@ namespace Cyrinex.Expertis.Engine.BE.FastData
             }
             RequestBase request;
 
-            using (inputStream = GetIncomingStream(inputStream, channelConfig, RMCrypto))
+            try
             {
-                request = GetRequest(inputStream);
+                using (inputStream = GetIncomingStream(inputStream, channelConfig, RMCrypto))
+                {
+                    request = GetRequest(inputStream);
+                }
+            }
+            catch
+            {
+                using (RMCrypto) { }
+                throw;
             }
 
 
             if (request == null)
+            {
+                using (RMCrypto) { }
                 return;
+            }
 
 
             Stream outputStream = new NetworkStream(socket, true);
@@ -178,11 +189,23 @@ namespace Cyrinex.Expertis.Engine.BE.FastData
         {
             int len = 0;
             byte[] data = BitConverter.GetBytes(len);
-            netStream.Read(data, 0, data.Length);
+            ReadAll(netStream, data, data.Length);
             len = BitConverter.ToInt32(data, 0);
             byte[] info = new byte[len];
-            netStream.Read(info, 0, len);
+            ReadAll(netStream, info, len);
             return info;
+        }
+
+        private static void ReadAll(Stream stream, byte[] buffer, int count)
+        {
+            int offset = 0;
+            while (offset < count)
+            {
+                int read = stream.Read(buffer, offset, count - offset);
+                if (read <= 0)
+                    throw new EndOfStreamException();
+                offset += read;
+            }
         }
 
         private static ChannelConfig GetChannelConfiguration(Stream netStream)
