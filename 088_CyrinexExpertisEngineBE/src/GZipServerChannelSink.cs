@@ -78,6 +78,8 @@ namespace Cyrinex.Expertis.Engine.BE
         {
             // Este método se utiliza en cuanto llega una petición
             Cyrinex.Expertis.Engine.BE.HostAppDomain.AddCall();
+            try
+            {
             bool doCompress = (requestHeaders["Compressed"] != null && Convert.ToBoolean(requestHeaders["Compressed"]));
             bool doEncrypt = false;
             string _key = requestHeaders["EncryptKey"] as string;
@@ -105,9 +107,12 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 responseStream = sm.GetOutgoingStream(responseStream);
 
-                Cyrinex.Expertis.Engine.BE.HostAppDomain.SubtractCall();
-
                 return sp;
+            }
+            }
+            finally
+            {
+                Cyrinex.Expertis.Engine.BE.HostAppDomain.SubtractCall();
             }
         }
 
