@@ -81,6 +81,10 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 string remotingUriSufix = null;
                 
+                IChannel previousChannel = ChannelServices.GetChannel("serverChannel");
+                if (previousChannel != null)
+                    ChannelServices.UnregisterChannel(previousChannel);
+
                 IChannel channel;
 
                 if (CHANNEL == HostChannel.TcpIp)
@@ -203,6 +207,19 @@ namespace Cyrinex.Expertis.Engine.BE
                     }
                     _socket.BeginReceiveFrom(miState.buf, 0, miState.buf.Length, SocketFlags.None, ref _anyRemoteIp, new AsyncCallback(BeginReceiveFromCallBack), miState);
                 }
+                catch (SocketException exception)
+                {
+                    Global.WriteToEventLog(exception);
+                    try
+                    {
+                        MiState miState = (MiState)asyncResult.AsyncState;
+                        _socket.BeginReceiveFrom(miState.buf, 0, miState.buf.Length, SocketFlags.None, ref _anyRemoteIp, new AsyncCallback(BeginReceiveFromCallBack), miState);
+                    }
+                    catch (Exception ex)
+                    {
+                        Global.WriteToEventLog(ex);
+                    }
+                }
                 catch (Exception exception)
                 {
                     Global.WriteToEventLog(exception);
@@ -271,7 +288,12 @@ namespace Cyrinex.Expertis.Engine.BE
             {
                 AppDomain workDomain = AppDomain.CreateDomain("WorkDomain", null, AppDomain.CurrentDomain.BaseDirectory, null, true);
                 HostAppDomain hostAppDomain = (HostAppDomain)workDomain.CreateInstanceAndUnwrap(typeof (HostAppDomain).Assembly.FullName, typeof(HostAppDomain).FullName);
-                hostAppDomain.Prepublish();
+                if (!hostAppDomain.Prepublish())
+                {
+                    AppDomain.Unload(workDomain);
+                    _recycling = false;
+                    return;
+                }
 
                 IChannelReceiver channel = ChannelServices.RegisteredChannels[0] as IChannelReceiver;
                 channel.StopListening(null);
@@ -279,7 +301,16 @@ namespace Cyrinex.Expertis.Engine.BE
 
                 FastDataService.Stop();
 
-                hostAppDomain.Publish();
+                if (!hostAppDomain.Publish())
+                {
+                    AppDomain.Unload(workDomain);
+                    channel.StartListening(null);
+                    InitSocketUDP();
+                    if (AdminData.GetAppConfig().UseFastData)
+                        InitFastDataService();
+                    _recycling = false;
+                    return;
+                }
 
                 ChannelServices.UnregisterChannel((IChannel)channel);
 
