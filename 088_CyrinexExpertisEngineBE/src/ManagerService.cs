@@ -271,6 +271,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 {
                     insertedProcess.SetOriginal(deletedProcess.Original);
                     processes.Remove(deletedProcess);
+                    ((IDataObject) deletedProcess).SetState(DataObjectState.Unmodified);
                 }
             }
         }
