@@ -14,7 +14,7 @@ namespace Cyrinex.Expertis.Engine.BE
     {
         private static RSACryptoServiceProvider _cryptoServiceProvider;
         private static string KeyContainerName = "ExpertisHostRSAKey";
-        private static int CryptographicKeyLength = 1024;
+        private static int CryptographicKeyLength = 2048;
 
         #region ICryptoService Members
 
