@@ -644,11 +644,19 @@ namespace Cyrinex.Expertis.Engine.DAL
             if (data != null)
             {
                 AdminData.BeginTx();
-                foreach (DataTable dt in data.Tables)
+                try
                 {
-                    AdminData.SetData(dt, resync);
+                    foreach (DataTable dt in data.Tables)
+                    {
+                        AdminData.SetData(dt, resync);
+                    }
+                    AdminData.CommitTx();
                 }
-                AdminData.CommitTx();
+                catch
+                {
+                    AdminData.RollBackTx();
+                    throw;
+                }
 
                 if (data.Tables.Count > 0)
                 {
@@ -845,7 +853,7 @@ namespace Cyrinex.Expertis.Engine.DAL
                             object newValue = CleanValue(dataRow[columnName]);
                             if (newValue != null)
                             {
-                                updateInfo.NewValues.Add(columnName, dataRow[columnName]);
+                                updateInfo.NewValues.Add(columnName, newValue);
                             }
                             break;
                         case DataObjectState.Deleted:
@@ -902,11 +910,19 @@ namespace Cyrinex.Expertis.Engine.DAL
             if (data != null)
             {
                 AdminData.BeginTx();
-                foreach (DataTable dt in data)
+                try
                 {
-                    AdminData.SetData(dt, resync);
+                    foreach (DataTable dt in data)
+                    {
+                        AdminData.SetData(dt, resync);
+                    }
+                    AdminData.CommitTx();
                 }
-                AdminData.CommitTx();
+                catch
+                {
+                    AdminData.RollBackTx();
+                    throw;
+                }
                 if (data.Length > 0)
                 {
                     return data[0];
@@ -926,11 +942,19 @@ namespace Cyrinex.Expertis.Engine.DAL
             if (data != null)
             {
                 AdminData.BeginTx();
-                foreach (DataTable dt in data)
+                try
                 {
-                    AdminData.SetData(dt, false);
+                    foreach (DataTable dt in data)
+                    {
+                        AdminData.SetData(dt, false);
+                    }
+                    AdminData.CommitTx();
                 }
-                AdminData.CommitTx();
+                catch
+                {
+                    AdminData.RollBackTx();
+                    throw;
+                }
                 if (data.Length > 0)
                 {
                     return (DataTable)data[0];
@@ -1081,16 +1105,19 @@ namespace Cyrinex.Expertis.Engine.DAL
         public static ConnectionInfo GetConnectionInfo(Guid dataBaseID)
         {
             ConnectionInfo dbInfo;
-            if (!s_SystemDataBaseCacheByID.TryGetValue(dataBaseID, out dbInfo))
+            lock (s_SystemDataBaseCacheByID)
             {
-                AdminData.FillDataBaseCache();
-                try
+                if (!s_SystemDataBaseCacheByID.TryGetValue(dataBaseID, out dbInfo))
                 {
-                    dbInfo = s_SystemDataBaseCacheByID[dataBaseID];
-                }
-                catch (KeyNotFoundException)
-                {
-                    throw new Exception(AdminData.GetMessageText("No se encontró información de la conexión para la base de datos con el identificador ") + Global.Quoted(dataBaseID.ToString()));
+                    AdminData.FillDataBaseCache();
+                    try
+                    {
+                        dbInfo = s_SystemDataBaseCacheByID[dataBaseID];
+                    }
+                    catch (KeyNotFoundException)
+                    {
+                        throw new Exception(AdminData.GetMessageText("No se encontró información de la conexión para la base de datos con el identificador ") + Global.Quoted(dataBaseID.ToString()));
+                    }
                 }
             }
             return dbInfo;
@@ -1098,14 +1125,18 @@ namespace Cyrinex.Expertis.Engine.DAL
 
         public static ConnectionInfo GetConnectionInfo(string databaseName)
         {
-            ConnectionInfo dbInfo = s_SystemDataBaseCacheByID.Values
-                .FirstOrDefault(db => db.DataBase.Equals(databaseName, StringComparison.InvariantCultureIgnoreCase));
-
-            if (dbInfo == null)
+            ConnectionInfo dbInfo;
+            lock (s_SystemDataBaseCacheByID)
             {
-                AdminData.FillDataBaseCache();
                 dbInfo = s_SystemDataBaseCacheByID.Values
                     .FirstOrDefault(db => db.DataBase.Equals(databaseName, StringComparison.InvariantCultureIgnoreCase));
+
+                if (dbInfo == null)
+                {
+                    AdminData.FillDataBaseCache();
+                    dbInfo = s_SystemDataBaseCacheByID.Values
+                        .FirstOrDefault(db => db.DataBase.Equals(databaseName, StringComparison.InvariantCultureIgnoreCase));
+                }
             }
 
             if (dbInfo == null)
@@ -1120,14 +1151,17 @@ namespace Cyrinex.Expertis.Engine.DAL
         /// </summary>
         private static void FillDataBaseCache()
         {
-            s_SystemDataBaseCacheByID.Clear();
-
-            List<DataBase> dataBases = AdminData.GetListOf<DataBase>(system: true);
-            foreach (DataBase db in dataBases)
+            lock (s_SystemDataBaseCacheByID)
             {
-                var connStr = SourceAdminData.DecryptPassword(db.ConnectionString);
-                ConnectionInfo info = new ConnectionInfo(db.IDBasedatos, db.BaseDatos, connStr);
-                s_SystemDataBaseCacheByID.Add(db.IDBasedatos, info);
+                s_SystemDataBaseCacheByID.Clear();
+
+                List<DataBase> dataBases = AdminData.GetListOf<DataBase>(system: true);
+                foreach (DataBase db in dataBases)
+                {
+                    var connStr = SourceAdminData.DecryptPassword(db.ConnectionString);
+                    ConnectionInfo info = new ConnectionInfo(db.IDBasedatos, db.BaseDatos, connStr);
+                    s_SystemDataBaseCacheByID.Add(db.IDBasedatos, info);
+                }
             }
         }
 
@@ -1196,12 +1230,15 @@ namespace Cyrinex.Expertis.Engine.DAL
         public static TableSchema GetApplicationTableSchema(string tableName)
         {
             TableSchema result = null;
-            if (!string.IsNullOrEmpty(tableName) && !s_ApplicationTableSchemaCache.TryGetValue(tableName, out result))
+            lock (s_ApplicationTableSchemaCache)
             {
-                var dataTable = GetData(tableName, FilterItem.Empty, withSchema: true);
-                dataTable.TableName = tableName;
-                result = TableSchema.FromDataTable(dataTable);
-                s_ApplicationTableSchemaCache.Add(tableName, result);
+                if (!string.IsNullOrEmpty(tableName) && !s_ApplicationTableSchemaCache.TryGetValue(tableName, out result))
+                {
+                    var dataTable = GetData(tableName, FilterItem.Empty, withSchema: true);
+                    dataTable.TableName = tableName;
+                    result = TableSchema.FromDataTable(dataTable);
+                    s_ApplicationTableSchemaCache.Add(tableName, result);
+                }
             }
             return result;
         }
@@ -1448,7 +1485,7 @@ namespace Cyrinex.Expertis.Engine.DAL
         
         public static void RefreshAppConfig()
         {
-            sAppConfig.Reset();
+            GetAppConfig().Reset();
         }
 
         public static DataTable GetEnums()

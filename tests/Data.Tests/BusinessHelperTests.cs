@@ -49,6 +49,18 @@ namespace Data.Tests
             Assert.IsFalse(read.Rows[0].IsNull("FechaCreacionAudi"));
         }
 
+        // A description typed with spaces around it is stored trimmed when the row is added, as it
+        // is when a row is changed.
+        [Test]
+        public void AnAddedRowIsStoredTrimmed()
+        {
+            var tipos = new TipoArticulo();
+            string code = NewCode();
+            Add(tipos, code, " Tipo con espacios ");
+
+            Assert.AreEqual("Tipo con espacios", tipos.Filter(new FilterItem("IDTipo", code)).Rows[0]["DescTipo"]);
+        }
+
         [Test]
         public void DataEngineCalledOnANewObjectReadsThroughItsContext()
         {
