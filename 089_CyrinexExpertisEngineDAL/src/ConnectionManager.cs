@@ -82,15 +82,18 @@ namespace Cyrinex.Expertis.Engine.DAL
             if (sessionConnection == null)
             {
                 sessionConnection = GetConnection(true);
-                // GetConnection(true) does not open the connection, so it is opened here before
-                // being registered.
-                sessionConnection.Connection.Open();
-                context.Connections.Add(sessionConnection);
-                context.Connection = sessionConnection;
-                if (context.TransactionID.HasValue)
+                if (!context.Connections.Contains(sessionConnection))
                 {
-                    sessionConnection.BeginTx();
+                    // GetConnection(true) does not open the connection, so it is opened here before
+                    // being registered.
+                    sessionConnection.Connection.Open();
+                    context.Connections.Add(sessionConnection);
+                    if (context.TransactionID.HasValue)
+                    {
+                        sessionConnection.BeginTx();
+                    }
                 }
+                context.Connection = sessionConnection;
             }
         }
 
@@ -145,13 +148,15 @@ namespace Cyrinex.Expertis.Engine.DAL
             Session session = SessionManager.GetSession(false);
             if (session != null)
             {
-                if (_DBConnectionActionObject == null)
+                IDBConnectionAction action = _DBConnectionActionObject;
+                if (action == null)
                 {
-                    _DBConnectionActionObject = GetDBConnectionActionObject();
+                    action = GetDBConnectionActionObject();
+                    _DBConnectionActionObject = action;
                 }
-                if (_DBConnectionActionObject != null)
+                if (action != null)
                 {
-                    _DBConnectionActionObject.ExecuteAction(connection, session.TokenInfo);
+                    action.ExecuteAction(connection, session.TokenInfo);
                 }
             }
         }
