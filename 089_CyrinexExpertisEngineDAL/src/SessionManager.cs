@@ -59,8 +59,11 @@ namespace Cyrinex.Expertis.Engine.DAL
 				InitAppState();
 			}
 			Session session = null;
-			// The lookup is made without taking the lock. A missing token leaves the session null.
-			s_SessionTokens.TryGetValue(token, out session);
+			// The lookup is made under the lock. A missing token leaves the session null.
+			lock (s_SessionTokens)
+			{
+				s_SessionTokens.TryGetValue(token, out session);
+			}
 
 			// When no update is requested, a missing session is returned as null. When an update
 			// is requested, a missing session throws instead.
@@ -234,25 +237,29 @@ namespace Cyrinex.Expertis.Engine.DAL
 			{
 				Session session;
 				
-				foreach(var values in serverSessionTimes)
+				lock (s_SessionTokens)
 				{
-					// This lookup and write happen without the lock.
-					if (s_SessionTokens.TryGetValue(values.Key, out session) && session.LastUsedTime < values.Value)
+					foreach(var values in serverSessionTimes)
 					{
-						session.LastUsedTime = values.Value;
+						// This lookup and write happen under the lock.
+						if (s_SessionTokens.TryGetValue(values.Key, out session) && session.LastUsedTime < values.Value)
+						{
+							session.LastUsedTime = values.Value;
+						}
 					}
 				}
 			}
 		}
 
 		/// <summary>
-		/// The array is sized before the lock is taken.
+		/// The array is sized after the lock is taken.
 		/// </summary>
 		public static KeyValuePair<Guid, DateTime>[] GetLastUsedTimes()
 		{
-			var lastUsed = new KeyValuePair<Guid, DateTime>[s_SessionTokens.Count];
+			KeyValuePair<Guid, DateTime>[] lastUsed;
 			lock (s_SessionTokens)
 			{
+				lastUsed = new KeyValuePair<Guid, DateTime>[s_SessionTokens.Count];
 				var svrIdx = 0;
 				foreach (var session in s_SessionTokens.Values)
 				{
@@ -274,8 +281,11 @@ namespace Cyrinex.Expertis.Engine.DAL
                 
 			// Example: with a lifetime of 30, a session last used 31 minutes ago is returned, and
 			// one used exactly 30 minutes ago is not.
-			return s_SessionTokens.Values.Where(ss => now.Subtract(ss.LastUsedTime).TotalMinutes > sessionLifeTime)
-				.Select(ss => ss.TokenInfo.Token).ToArray();
+			lock (s_SessionTokens)
+			{
+				return s_SessionTokens.Values.Where(ss => now.Subtract(ss.LastUsedTime).TotalMinutes > sessionLifeTime)
+					.Select(ss => ss.TokenInfo.Token).ToArray();
+			}
 		}
 		/// <summary>
 		/// Initialice the static token collection based on valid sessions in system database.
