@@ -91,7 +91,7 @@ namespace Cyrinex.Expertis.Engine.DAL
                 _BTxCounter = 0;
                 return true;
             }
-            else
+            else if (_BTxCounter > 0)
                 _BTxCounter--;
 
             return false;
