@@ -265,9 +265,9 @@ namespace Cyrinex.Expertis.Engine {
 		/// <returns></returns>
 		/// <remarks></remarks>
 		public string ComposeFilterItem(LikeFilterItem filterItem) {
-            // The pattern is passed on with "*" as the wildcard. FormatString then escapes and
+            // Any "%" in the pattern becomes "*", the wildcard used here. FormatString then escapes and
             // quotes it like any other text.
-            string lstrValue = Strings.Replace(filterItem.Value, "*", "*", 1, -1, CompareMethod.Text);
+            string lstrValue = Strings.Replace(filterItem.Value, "%", SqlWildCard, 1, -1, CompareMethod.Text);
 			string lstrFilter = FieldName(filterItem.FieldName) + cLike + FormatString(lstrValue);
 			if( filterItem.Like ) {
 				return lstrFilter;

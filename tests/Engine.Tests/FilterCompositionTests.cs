@@ -70,6 +70,17 @@ namespace Engine.Tests
         }
 
         [Test]
+        public void CrystalComposesLikeWithItsOwnWildcard()
+        {
+            // The screens' like filters carry "%" (e.g. 041 CIComOT); the report's selection takes "*".
+            Filter filter = new Filter();
+            filter.Add(new LikeFilterItem("DescOT", "%bomba%"));
+            filter.Add(new LikeFilterItem("Texto", "ab*", false));
+            Assert.AreEqual("({LSTMNTOOT.DescOT} like '*bomba*' and not ({LSTMNTOOT.Texto} like 'ab*'))",
+                filter.Compose(new CrystalFilterComposer("LSTMNTOOT")));
+        }
+
+        [Test]
         public void NoRowsAndEmptyFilters()
         {
             Assert.AreEqual("1=2", SqlFilterComposer.Compose(FilterItem.Empty));
