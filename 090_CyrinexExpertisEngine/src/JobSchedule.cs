@@ -102,7 +102,7 @@ namespace Cyrinex.Expertis.Engine {
         /// Error en el proceso de planificación del trabajo.
         /// </summary>
         /// <remarks></remarks>
-        ScheduleError = ToSchedule + 2
+        ScheduleError = ExecuteError + 1
     }
 
     /// <summary>
