@@ -74,7 +74,8 @@ namespace Cyrinex.Expertis.Engine {
         internal static void SetDateTimeMode(DataTable dataTable) {
             foreach (DataColumn dataColumn in dataTable.Columns)
                 // Cambiamos el modo de fecha y hora de las columnas de tipo DateTime a Unspecified
-                if (dataColumn.DataType == typeof(System.DateTime) && dataColumn.DateTimeMode != DataSetDateTime.Unspecified)
+                if (dataColumn.DataType == typeof(System.DateTime) && dataColumn.DateTimeMode != DataSetDateTime.Unspecified
+                    && (dataColumn.DateTimeMode == DataSetDateTime.UnspecifiedLocal || dataTable.Rows.Count == 0))
                     dataColumn.DateTimeMode = DataSetDateTime.Unspecified;
         }
     }
