@@ -53,12 +53,23 @@ namespace Cyrinex.Expertis.Engine {
             // immediately afterwards, so later calls in the same call context still see it.
             System.Runtime.Remoting.Messaging.CallContext.FreeNamedDataSlot("SessionInformation");
 
-            ReportDocument document = LoadReportDocument(report);
+            ReportDocument document;
+            try {
+                document = LoadReportDocument(report);
+            }
+            finally {
+                System.Runtime.Remoting.Messaging.CallContext.SetData("SessionInformation", SessionInfo);
+            }
 
-            System.Runtime.Remoting.Messaging.CallContext.SetData("SessionInformation", SessionInfo);
-
-            this.Merge(report, document);
-            this.DataBinding(report, document);
+            try {
+                this.Merge(report, document);
+                this.DataBinding(report, document);
+            }
+            catch {
+                document.Close();
+                document.Dispose();
+                throw;
+            }
 
             return document;
         }
@@ -263,8 +274,8 @@ namespace Cyrinex.Expertis.Engine {
                     }
                 }
                 if (crParam.ParameterValueKind != ParameterValueKind.BooleanParameter && param.MinimumValue != null && param.MaximumValue != null) {
-                    crParam.MaximumValue = param.MinimumValue;
-                    crParam.MinimumValue = param.MaximumValue;
+                    crParam.MaximumValue = param.MaximumValue;
+                    crParam.MinimumValue = param.MinimumValue;
                 }
                 // Current values are reassigned only when at least one value was added, so a
                 // parameter with an empty value list keeps its existing values.
