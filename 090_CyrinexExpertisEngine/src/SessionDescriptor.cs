@@ -654,7 +654,7 @@ namespace Cyrinex.Expertis.Engine
         {
             s = s.Trim().ToUpper();
                    
-            fixed (char* str = s.ToCharArray())
+            fixed (char* str = s)
             {
                 char* chPtr = str;               
                 var hash1 = unchecked((int)0x15051505);
