@@ -176,6 +176,8 @@ namespace Cyrinex.Expertis.Engine.OraDAL
         public static bool? GetNullableBoolean(DbDataReader dataReader, int column)
         {
             string errMessage;
+            if (dataReader.IsDBNull(column))
+                return null;
             try
             {
                 return Convert.ToInt16(dataReader.GetValue(column)) > 0;
@@ -209,6 +211,8 @@ namespace Cyrinex.Expertis.Engine.OraDAL
         public static Guid? GetNullableGuid(DbDataReader dataReader, int column)
         {
             string errMessage;
+            if (dataReader.IsDBNull(column))
+                return null;
 
             try
             {
