@@ -25,6 +25,7 @@ namespace Cyrinex.Expertis.Engine.OraDAL
         /// <returns></returns>
         public override string GenerateSentence()
         {
+            string originalFirstField = mcolSelectFields.Count > 0 ? mcolSelectFields[0] : null;
             IFilter topFilter = GetTopFilter();
             string sqlFilter = null;
 
@@ -57,6 +58,7 @@ namespace Cyrinex.Expertis.Engine.OraDAL
 
             if (topFilter != null)
             {
+                mcolSelectFields[0] = originalFirstField;
                 strSelect = "select * from (" + strSelect + ") where " + topFilter.Compose(new OraFilterComposer());
             }
 
