@@ -100,7 +100,7 @@ namespace Cyrinex.Expertis.Business.Help {
             var oUser = AdminData.GetListOf<User>(new GuidFilterItem("IDUsuario", AdminData.GetSessionInfo().UserID), null, true).FirstOrDefault();
             if ((oUser != null)) {
                 oUser.IDPrograma = null;
-                General.SetData((IList<Cyrinex.Expertis.Engine.DataObjects.IDataObject>)(object)oUser);
+                General.SetData(new List<Cyrinex.Expertis.Engine.DataObjects.IDataObject> { oUser });
             }
         }
     }
