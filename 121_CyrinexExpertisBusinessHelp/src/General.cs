@@ -22,5 +22,15 @@ namespace Cyrinex.Expertis.Business.Help
             ManagerService oService = new ManagerService();
             oService.SetSystemData(data);
         }
+
+        /// <summary>
+        /// The table's changed rows are written to the system database, the table's name naming
+        /// the system table.
+        /// </summary>
+        public static void SetData(System.Data.DataTable data)
+        {
+            AdminData.SetSystemDbAsCurrentConnection();
+            AdminData.SetData(data, false);
+        }
     }
 }

@@ -60,11 +60,11 @@ namespace Cyrinex.Expertis.Business.Help
         }
         private void Update_xHelp(DataTable data) {
             data.TableName = "xHelp";
-            General.SetData((IList<Cyrinex.Expertis.Engine.DataObjects.IDataObject>)(object)data);
+            General.SetData(data);
         }
         private void Update_xProgramItemHelp(DataTable data) {
             data.TableName = "xProgramItemHelp";
-            General.SetData((IList<Cyrinex.Expertis.Engine.DataObjects.IDataObject>)(object)data);
+            General.SetData(data);
         }
         public void ADDProgramItemHelp(DataTable data) {
             ProgramItemHelp oProgramItemHelp;
@@ -73,7 +73,7 @@ namespace Cyrinex.Expertis.Business.Help
                     // Nz turns a null Orden or Type into 0, while a null id would still fail the
                     // Guid cast.
                     oProgramItemHelp = this.ADDProgramItemHelp((Guid)dr["IDProgramItem"], (Guid)dr["IDHelp"], Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Global.Nz(dr["Orden"], 0)), Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Global.Nz(dr["Type"], 0)));
-                    General.SetData((IList<Cyrinex.Expertis.Engine.DataObjects.IDataObject>)(object)oProgramItemHelp);
+                    General.SetData(new List<Cyrinex.Expertis.Engine.DataObjects.IDataObject> { oProgramItemHelp });
                 }
             }
         }
