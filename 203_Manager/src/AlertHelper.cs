@@ -385,8 +385,12 @@ namespace Manager
                     {
                         // Saved fields are matched back by display name, not by id, because only
                         // the name is written to XML. A renamed or removed field makes Find return
-                        // null, and setting the flags then throws.
+                        // null, and that saved field is then skipped.
                         var designField = designTable.Fields.Find(f => f.DisplayName.Equals(fld.Name, StringComparison.CurrentCultureIgnoreCase));
+                        if (designField == null)
+                        {
+                            continue;
+                        }
                         designField.IsSelectedAfter = fld.IsSelectedAfter;
                         designField.IsSelectedBefore = fld.IsSelectedBefore;
                         designField.IsMainRelationSelected = fld.IsMainRelationSelected;
@@ -409,9 +413,13 @@ namespace Manager
                     foreach (string fieldName in previousForeignFields)
                     {
                         // Fields are matched by display name without regard to case. A name that
-                        // no longer exists in the table makes Find return null, and this
-                        // assignment then throws.
-                        table.Fields.Find(df => df.DisplayName.Equals(fieldName, StringComparison.CurrentCultureIgnoreCase)).IsRelationSelected = true;
+                        // no longer exists in the table makes Find return null, and that name
+                        // is then skipped.
+                        var relationField = table.Fields.Find(df => df.DisplayName.Equals(fieldName, StringComparison.CurrentCultureIgnoreCase));
+                        if (relationField != null)
+                        {
+                            relationField.IsRelationSelected = true;
+                        }
                     }
                 }
 
