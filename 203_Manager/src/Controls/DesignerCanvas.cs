@@ -351,9 +351,9 @@ namespace Manager.Controls
         /// <param name="e">Evento que lanza de accion</param>
         void ItemForeignKeyDoubleClick(object sender, ForeignKeyRoutedEventArgs e)
         {
-            // Each entry is cast in this loop, so here Items must hold only TableDesigner objects.
+            // Only TableDesigner entries of Items are checked in this loop.
             // A relation already on the canvas is not added a second time.
-            foreach (TableDesigner tb in Items)
+            foreach (TableDesigner tb in Items.OfType<TableDesigner>())
                 if (tb.RelationID.Equals(e.RelationID))
                     return;
 
