@@ -198,7 +198,8 @@ namespace Manager.Controls
         private void OnMouseLeftButtonDown(object sender, MouseButtonEventArgs e)
         {
             FrameworkElement element = sender as FrameworkElement;
-            CurrentPosition = e.GetPosition(this.ActiveWindow);
+            Window window = Window.GetWindow(this) ?? this.ActiveWindow;
+            CurrentPosition = e.GetPosition(window);
             
             // The header and the grips share this handler, and the sender decides between moving
             // and resizing.
@@ -215,25 +216,33 @@ namespace Manager.Controls
 
             // Tracked on the window so the drag continues when the pointer leaves the panel. The
             // handlers are removed on button up.
-            ActiveWindow.MouseMove += new MouseEventHandler(Parent_MouseMove);
-            ActiveWindow.MouseLeftButtonUp += new MouseButtonEventHandler(Parent_MouseLeftButtonUp);
+            window.MouseMove -= new MouseEventHandler(Parent_MouseMove);
+            window.MouseLeftButtonUp -= new MouseButtonEventHandler(Parent_MouseLeftButtonUp);
+            window.MouseMove += new MouseEventHandler(Parent_MouseMove);
+            window.MouseLeftButtonUp += new MouseButtonEventHandler(Parent_MouseLeftButtonUp);
+            element.CaptureMouse();
         }
 
         private void Parent_MouseLeftButtonUp(object sender, MouseButtonEventArgs e)
         {
             // Delegates built from the same method and target compare equal, so this removes the
             // handlers added on mouse down.
-            ActiveWindow.MouseMove -= new MouseEventHandler(Parent_MouseMove);
-            ActiveWindow.MouseLeftButtonUp -= new MouseButtonEventHandler(Parent_MouseLeftButtonUp);
+            Window window = (Window)sender;
+            window.MouseMove -= new MouseEventHandler(Parent_MouseMove);
+            window.MouseLeftButtonUp -= new MouseButtonEventHandler(Parent_MouseLeftButtonUp);
+            Mouse.Capture(null);
 
             Cursor = Cursors.Arrow;
             IsResizing = false;
             IsMoving = false;
+            CurrentResizeGrip = null;
+            OffsetX = 0;
+            OffsetY = 0;
         }
 
         private void Parent_MouseMove(object sender, MouseEventArgs e)
         {
-            Point newPosition = e.GetPosition(this.ActiveWindow);
+            Point newPosition = e.GetPosition((Window)sender);
 
             // Each grip recomputes only its own axes: the corner grip both, NS only Y, WE only X.
             // An axis that is not recomputed keeps its previous offset.
@@ -260,6 +269,10 @@ namespace Manager.Controls
                     {
                         Cursor = Cursors.SizeWE;
                     }
+                    break;
+                default:
+                    this.OffsetX = newPosition.X - CurrentPosition.X;
+                    this.OffsetY = newPosition.Y - CurrentPosition.Y;
                     break;
             }
             // Offsets are per move, not since mouse down. Going from X 100 to 103 gives 3, and the
