@@ -97,9 +97,8 @@ namespace Manager
                 var regExp = new Regex("[A-Z]");
                 var names = Enum.GetNames(typeof(TEnum)).Select(s => regExp.Replace(s, " $&", int.MaxValue, 1)).ToList();
                 returnList = new List<EnumUIModel>();
-                // Values here are positions 0, 1, 2 in declaration order, not the enumeration's
-                // own values, so they match only for enumerations numbered consecutively from
-                // zero.
+                // Each value is the enumeration's own value for the member found at the same
+                // position in declaration order.
                 int i = 0;
                 names.ForEach((item) =>
                 {
@@ -107,7 +106,7 @@ namespace Manager
                     enumerate.InitialiseNewData();
                     enumerate.EnumName = typeof(TEnum).Name;
                     enumerate.EnumMember = item;
-                    enumerate.Value = i++;
+                    enumerate.Value = GetEnumValue(typeof(TEnum), Enum.GetNames(typeof(TEnum))[i++]);
                     (returnList as List<EnumUIModel>).Add(enumerate);
                 });
 
