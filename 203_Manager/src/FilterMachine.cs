@@ -10,16 +10,17 @@ namespace Manager
     internal static class FilterMachine
     {
         /// <summary>
-        /// Keyed by item type only, so the first filter compiled for a type is reused by later
-        /// calls whatever property names they pass.
+        /// Keyed by item type and the requested property names, so each compiled filter is reused
+        /// only by calls that ask for the same properties.
         /// </summary>
-        static readonly Dictionary<Type, IFilterMachine> Filters = new Dictionary<Type, IFilterMachine>();
+        static readonly Dictionary<Tuple<Type, string>, IFilterMachine> KeyedFilters = new Dictionary<Tuple<Type, string>, IFilterMachine>();
 
         public static IFilterMachine CompileSearchLambda(Type itemType, string filterPropertyName)
         {
             // Compiles only on a cache miss; a null result is never cached, so the next call tries
             // again.
-            if (!Filters.ContainsKey(itemType))
+            var cacheKey = Tuple.Create(itemType, "S:" + filterPropertyName);
+            if (!KeyedFilters.ContainsKey(cacheKey))
             {
                 // we need to find a body expression using the following equivalent C# lambda:
                 // (Item item, string findString) => item.PropertyName.Contains(findString);
@@ -66,11 +67,11 @@ namespace Manager
                     return null;
                 }
 
-                Filters.Add(itemType, (IFilterMachine)Activator.CreateInstance(
+                KeyedFilters.Add(cacheKey, (IFilterMachine)Activator.CreateInstance(
                     typeof(FilterMachine<>).MakeGenericType(itemType), filterExpression, itemParam, stringParam));
             }
 
-            return Filters[itemType];
+            return KeyedFilters[cacheKey];
         }
 
         /// <summary>
@@ -78,7 +79,8 @@ namespace Manager
         /// </summary>
         public static IFilterMachine CompileFilterLambda(Type itemType, List<string> filterablePropertyList)
         {
-            if (!Filters.ContainsKey(itemType))
+            var cacheKey = Tuple.Create(itemType, "F:" + string.Join(",", filterablePropertyList));
+            if (!KeyedFilters.ContainsKey(cacheKey))
             {
                 // we need to find a body expression using the following equivalent C# lambda:
                 // (Item item, string findString) => item.PropertyName.Contains(findString);
@@ -106,11 +108,11 @@ namespace Manager
 
                 // The generic filter is built by reflection because the item type is known only at
                 // runtime.
-                Filters.Add(itemType, (IFilterMachine)Activator.CreateInstance(
+                KeyedFilters.Add(cacheKey, (IFilterMachine)Activator.CreateInstance(
                     typeof(FilterMachine<>).MakeGenericType(itemType), filterExpression, itemParam, stringParam));
             }
 
-            return Filters[itemType];
+            return KeyedFilters[cacheKey];
         }
 
         /// <summary>

@@ -98,6 +98,22 @@ namespace Manager.Tests
         }
 
         [Test]
+        public void TheUsersSelectorSearchesTheirNamesAfterTheUsersListWasSearched()
+        {
+            // UsersViewModel's search box, then the selector that adds users to a group
+            // (WorkspaceHelper.LoadSelector), which searches the users' names alone.
+            var users = ModelRepository.GetList<User>().Select(u => new UserUIModel(u)).ToList();
+            FilterMachine.CompileFilterLambda(typeof(UserUIModel),
+                new System.Collections.Generic.List<string> { "UserName", "GroupDisplay", "EnterpriseDisplay" });
+            IFilterMachine selector = FilterMachine.CompileSearchLambda(typeof(UserUIModel), "Name");
+
+            selector.FilterText = "empresa";
+            Assert.IsFalse(selector.Filter(users).Cast<UserUIModel>().Any());
+            selector.FilterText = "adm";
+            Assert.AreEqual(new[] { "admin" }, selector.Filter(users).Cast<UserUIModel>().Select(u => u.UserName).ToArray());
+        }
+
+        [Test]
         public void AGroupKeepsItsProgramsAndEntityRestrictionsAndDeletingItTakesItsEntities()
         {
             // GroupsViewModel: a new group, then its details as AddNewEntityDetail adds them.

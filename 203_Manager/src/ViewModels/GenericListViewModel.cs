@@ -59,8 +59,8 @@ namespace Manager.ViewModels
                 filterPropertyName = "Name";
             }
 
-            // The returned filter is shared with every other list of the same item type, and it is
-            // null if that property does not exist.
+            // The returned filter is shared with every other list of the same item type and
+            // property, and it is null if that property does not exist.
             Filter = FilterMachine.CompileSearchLambda(filterDataType, filterPropertyName);
         }
 
