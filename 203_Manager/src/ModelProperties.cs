@@ -73,7 +73,7 @@ namespace Manager
         {
             get
             {
-                if (this.Attributes.AssociatedTo == null ||
+                if (this.Attributes?.AssociatedTo == null ||
                     !Util.ModelProperties.TryGetValue(Property.ReflectedType, out var properties))
                     return null;
                 return properties.FirstOrDefault(x => x.Name.Equals(Attributes.AssociatedTo));
