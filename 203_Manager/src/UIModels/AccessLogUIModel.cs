@@ -11,12 +11,11 @@ namespace Manager.UIModels
     public class AccessLogUIModel : UIModelBase<AccessLog>
     {
         /// <summary>
-        /// Unlike the other members, this reads Data without a null check, so it throws when Data
-        /// is null.
+        /// Like the other members, this falls back to an empty value when Data is null.
         /// </summary>
         public override string Name
         {
-            get { return Data.ApplicationName; }
+            get { return Data != null ? Data.ApplicationName : string.Empty; }
         }
 
         public AccessLogUIModel(AccessLog data): base(data)
