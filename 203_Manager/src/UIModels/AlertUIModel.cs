@@ -28,8 +28,8 @@ namespace Manager.UIModels
             set
             {
                 Data.Description = value;
-                // Editing the description raises the notification for Trigger, not Description.
-                NotifyDataChanged(() => Trigger);
+                // Editing the description raises the notification for Description.
+                NotifyDataChanged(() => Description);
             }
         }
 
@@ -42,8 +42,8 @@ namespace Manager.UIModels
             set
             {
                 Data.AlertType = (int)value;
-                // Same as above: changing the alert type notifies under Trigger.
-                NotifyDataChanged(() => Trigger);
+                // Changing the alert type notifies under AlertType.
+                NotifyDataChanged(() => AlertType);
             }
         }
 
