@@ -114,6 +114,22 @@ namespace Manager.Tests
         }
 
         [Test]
+        public void ANewDatabaseWithNoEnterpriseYetIsSearchedWithTheOthers()
+        {
+            // DatabasesViewModel.AddNewEntityBase puts the new row in the list that its search box
+            // filters, on the columns of GetFilterableProperties.
+            var added = new DatabaseUIModel();
+            added.InitialiseNewData();
+            added.DataBaseName = "Consola";
+            var databases = ModelRepository.GetList<DataBase>().Select(d => new DatabaseUIModel(d)).ToList();
+            IFilterMachine filter = FilterMachine.CompileFilterLambda(typeof(DatabaseUIModel),
+                new System.Collections.Generic.List<string> { "DataBaseName", "DataBaseDescription", "ConnectionString", "EnterpriseDisplay", "MenuDisplay" });
+
+            filter.FilterText = "empresa";
+            Assert.AreEqual(new[] { DatabaseId }, filter.Filter(databases).Cast<DatabaseUIModel>().Select(d => d.IDBasedatos).ToArray());
+        }
+
+        [Test]
         public void AGroupKeepsItsProgramsAndEntityRestrictionsAndDeletingItTakesItsEntities()
         {
             // GroupsViewModel: a new group, then its details as AddNewEntityDetail adds them.

@@ -120,10 +120,10 @@ namespace Manager.UIModels
         {
             get
             {
-                // Queries the enterprise on every read. The result is used without a null check,
-                // so an id with no matching enterprise throws here.
+                // Queries the enterprise on every read. An id with no matching enterprise gives
+                // null.
                 var ent = Models.ModelRepository.GetModel<Enterprise>(e => e.IDEmpresa.Equals(EnterpriseID));
-                return ent.DescEmpresa;
+                return ent == null ? null : ent.DescEmpresa;
             }
         }
 
