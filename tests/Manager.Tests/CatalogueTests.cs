@@ -136,6 +136,28 @@ namespace Manager.Tests
         }
 
         [Test]
+        public void ANewEnumerationTranslationTypedSeveralTimesIsSavedOnceWithTheLastText()
+        {
+            // EnumsViewModel's empty row for a language: the text typed, changed, cleared and
+            // typed again before the save.
+            Enumerate member = ModelRepository.GetList<Enumerate>()
+                .Where(e => !ModelRepository.GetList<EnumerateTraslation>(t => t.NombEnum == e.NombEnum && t.NombMiembro == e.NombMiembro).Any())
+                .First();
+            var translation = new EnumTranslationUIModel(LanguageId, member.NombEnum, member.NombMiembro);
+            translation.Translation = "Primera";
+            translation.Translation = "Segunda";
+            translation.Translation = string.Empty;
+            translation.Translation = "Tercera";
+            Save();
+
+            ModelRepository.Clear();
+            var saved = ModelRepository.GetList<EnumerateTraslation>(t => t.NombEnum == member.NombEnum && t.NombMiembro == member.NombMiembro).ToList();
+            Assert.AreEqual(new[] { "Tercera" }, saved.Select(t => t.Traduccion).ToArray());
+            ModelRepository.DeleteModel(saved.Single());
+            Save();
+        }
+
+        [Test]
         public void AnEnumerationMemberIsAddedRenamedAndDeleted()
         {
             // EnumsViewModel.AddNewEntityBase, then its Name, Member and Value fields.

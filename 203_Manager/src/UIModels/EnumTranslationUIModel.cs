@@ -1,4 +1,5 @@
 using System;
+using System.Linq;
 using Cyrinex.Expertis.Engine.DataObjects;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using Manager.Models;
@@ -78,15 +79,19 @@ namespace Manager.UIModels
             }
             set
             {
-                // Only a record that is already stored gets edited in place; a New record takes
-                // the else branch and a fresh record replaces it.
-                if (EnumerateTraslation != null && EnumerateTraslation.State != DataObjectState.New)
+                // A record that already exists, stored or new, gets edited in place; only when
+                // there is no record yet is a fresh one created.
+                if (EnumerateTraslation != null)
                 {
                     EnumerateTraslation.Traduccion = value;
                     // Clearing an existing translation to exactly an empty string deletes the
                     // record from the repository; null is written without a delete.
                     if (value == string.Empty)
                         ModelRepository.DeleteModel(Data);
+                    // A new record that was cleared has left the repository, so typing again
+                    // puts it back.
+                    else if (value != null && EnumerateTraslation.State == DataObjectState.New && !ModelRepository.GetList<EnumerateTraslation>().Contains(EnumerateTraslation))
+                        ModelRepository.AddModel(Data);
                 }
                 else if (!string.IsNullOrEmpty(value))
                 {
