@@ -60,13 +60,14 @@ namespace Manager.UIModels
         /// </summary>
         public int SecurityID
         {
-            // Write-only; it notifies under GroupID instead of its own name.
+            // Write-only; it notifies the restriction flags derived from it.
             set
             {
                 if (Data.IDSeguridad.Equals(value))
                     return;
                 Data.IDSeguridad = value;
-                NotifyDataChanged(() => GroupID);
+                NotifyDataChanged(() => IsDenyRead);
+                NotifyDataChanged(() => IsDenyUpdate);
             }
         }
 
