@@ -100,13 +100,13 @@ namespace Manager.UIModels
             get
             {
                 // Looks up the enterprise each time the property is read. If no enterprise
-                // matches, DescEmpresa is read from whatever GetModel returns.
+                // matches, the display is null.
                 Enterprise empresa = ModelRepository.GetModel<Enterprise>(delegate(Enterprise e)
                 {
                     return e.IDEmpresa.Equals(Data.IDEmpresa);
                 });
 
-                return empresa.DescEmpresa;
+                return empresa != null ? empresa.DescEmpresa : null;
             }
         }
 
@@ -141,7 +141,7 @@ namespace Manager.UIModels
                     return m.MenuItemID.Equals(Data.IDMenu);
                 });
 
-                return men.MenuItemDesc;
+                return men != null ? men.MenuItemDesc : null;
             }
         }
 
@@ -172,7 +172,7 @@ namespace Manager.UIModels
                     return c.CounterId.Equals(Data.CounterID.Value);
                 });
 
-                // A counter that is not found gives null rather than a failed read, unlike the
+                // A counter that is not found gives null rather than a failed read, like the
                 // enterprise and menu lookups.
                 if (men != null)
                     return men.CounterDesc;
