@@ -175,7 +175,7 @@ namespace Manager.UIModels
 					return e.IDEmpresa.Equals(Data.IDEmpresa);
 				});
 
-				return empresa.DescEmpresa;
+				return empresa == null ? null : empresa.DescEmpresa;
 			}
 		}
 
