@@ -31,9 +31,10 @@ namespace Manager.UIModels
                 if (this.ProgramID.Equals(Guid.Empty))
                     return "-";
 
-                // Looks up the program caption on each read. The result is used without a null
-                // check.
-                return ModelRepository.GetModel<Program>(pr => pr.IDPrograma.Equals(this.ProgramID)).Caption;
+                // Looks up the program caption on each read. A program that is not found
+                // yields null.
+                var program = ModelRepository.GetModel<Program>(pr => pr.IDPrograma.Equals(this.ProgramID));
+                return program == null ? null : program.Caption;
             }
         }
 
