@@ -95,8 +95,8 @@ namespace Manager.UIModels
             }
             set
             {
-                // Throws when assigned null.
-                if (value.Equals(Data.DesignDescription)) return;
+                // A null value is compared like any other value.
+                if (string.Equals(value, Data.DesignDescription)) return;
 
                 Data.DesignDescription = value;
                 NotifyDataChanged(() => DesignDescription);
@@ -141,9 +141,9 @@ namespace Manager.UIModels
             {
                 if (Data.Type == (int)value) return;
                 Data.Type = (int)value;
-                // Raises a plain change notification rather than NotifyDataChanged, and Type is
-                // not notified as well.
-                OnPropertyChanged(() => MenuItemType);
+                // Type shares the same backing value, so it is notified as well.
+                NotifyDataChanged(() => MenuItemType);
+                NotifyDataChanged(() => Type);
             }
         }
 
