@@ -30,9 +30,9 @@ namespace Manager.UIModels
         {
             get
             {
-				// This is read from the record directly, so there is no fallback when Data is
-				// null. ProgramId below does have one.
-				return this.TranslationProgram.IDPrograma;
+				// This goes through ProgramId below, which falls back to the stored program id
+				// when Data is null.
+				return this.ProgramId;
             }
         }
 
