@@ -124,6 +124,8 @@ namespace Manager.UIModels
             {
                 return t.IDTabla.Equals(RelTableID);
             });
+            if (relatedTableObj == null)
+                return relationEntityDescription;
             IEnumerable<Entity> entities = ModelRepository.GetList<Entity>();
             foreach (Entity e in entities)
             {
