@@ -80,7 +80,7 @@ namespace Manager.UIModels
                     return;
 
                 Data.DescInforme = value;
-                OnPropertyChanged(() => ReportDisplay);
+                NotifyDataChanged(() => ReportDisplay);
             }
         }
 
