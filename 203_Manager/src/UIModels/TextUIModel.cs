@@ -47,6 +47,7 @@ namespace Manager.UIModels
                     return;
 
                 Data.TextValue = value;
+                NotifyDataChanged(() => DesignText);
             }
         }
 
