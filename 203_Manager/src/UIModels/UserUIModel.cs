@@ -29,7 +29,7 @@ namespace Manager.UIModels
                     return;
 
                 Data.IDUsuario = value;
-                NotifyDataChanged(() => DatabaseID);
+                NotifyDataChanged(() => UserID);
                 OnPropertyChanged(() => DatabaseDisplay);
             }
         }
