@@ -74,10 +74,12 @@ namespace Manager
                 return new System.Windows.Media.Imaging.BitmapImage(new System.Uri("pack://application:,,,/themes/images/unknown.ico"));
             }
 
-            System.Drawing.Bitmap bmp = icon.ToBitmap();
             MemoryStream stream = new MemoryStream();
-            // Re-encoded as PNG so WPF can decode a GDI+ bitmap through a stream.
-            bmp.Save(stream, System.Drawing.Imaging.ImageFormat.Png);
+            using (System.Drawing.Bitmap bmp = icon.ToBitmap())
+            {
+                // Re-encoded as PNG so WPF can decode a GDI+ bitmap through a stream.
+                bmp.Save(stream, System.Drawing.Imaging.ImageFormat.Png);
+            }
 
             BitmapImage result = new BitmapImage();
             result.BeginInit();
