@@ -289,9 +289,9 @@ namespace Manager.Controls
         private void AddTable(Guid primaryKeyTable, Guid fieldId, Guid relationID)
         {
             Table tb = ModelRepository.GetModel<Table>(t => t.IDTabla.Equals(primaryKeyTable));
-            // CopyNumber counts the designers already holding the same table, so the first copy
-            // gets 0, the second 1, and so on.
-            int countTable = Items.OfType<TableDesigner>().Count(x => x.Table.Equals(tb));
+            // CopyNumber is one more than the highest copy already holding the same table, so the
+            // first copy gets 0, the second 1, and a number still in use is never given again.
+            int countTable = Items.OfType<TableDesigner>().Where(x => x.Table.Equals(tb)).Select(x => x.CopyNumber + 1).DefaultIfEmpty(0).Max();
             TableDesigner designElement = new TableDesigner(tb) { IsMainEntity = false, CopyNumber = countTable, RelationID = relationID };
             Items.Add(designElement);
             // The index is the new designer's position after the Add, so its panel takes the next

@@ -123,7 +123,8 @@ namespace Manager.ViewModels
             // "u", "t.a = u.b". The keywords are matched in lower case only, which is why the text
             // is lowered first.
             string[] splitString = new string[] { SELECT, FROM, LEFTOUTERJOIN, ON };
-            var splittedStatement = sqlStatement.ToLower().Split(splitString, StringSplitOptions.RemoveEmptyEntries);
+            var splittedStatement = sqlStatement.ToLower().Split(splitString, StringSplitOptions.None);
+            splittedStatement = splittedStatement.Skip(splittedStatement[0].Length == 0 ? 1 : 0).ToArray();
 
             // Fewer than two parts means there is no FROM clause, and null is returned.
             if (splittedStatement.Length < 2)
@@ -146,12 +147,12 @@ namespace Manager.ViewModels
                     bool isEntityMainTable = false;
                     int copyNumber = 0;
 
-                    tableName = GetTableRawName(tableName, out copyNumber);
+                    string tableRawName = GetTableRawName(tableName, out copyNumber);
                     TableDesigner existingDesigner = TableDesigners.OfType<TableDesigner>().FirstOrDefault(td => td.Name.Equals(tableName, StringComparison.OrdinalIgnoreCase));
 
                     if (existingDesigner == null)
                     {
-                        probableTables = ModelRepository.GetList<Table>(t => t.Tabla.Equals(tableName, StringComparison.InvariantCultureIgnoreCase));
+                        probableTables = ModelRepository.GetList<Table>(t => t.Tabla.Equals(tableRawName, StringComparison.InvariantCultureIgnoreCase));
                         var designer = probableTables.First();
 
                         existingDesigner = new TableDesigner { Table = designer, IsMainEntity = isEntityMainTable, CopyNumber = copyNumber };
@@ -381,7 +382,7 @@ namespace Manager.ViewModels
 
             // Drops the trailing comma of the " ," separators, e.g. "select t.a ,t.b ," becomes
             // "select t.a ,t.b ".
-            columns = columns.Remove(columns.Count() - 1);
+            columns = columns.TrimEnd(',');
             SqlStatement = BeautifySqlStatement(columns + FROM + parts[1]);
         }
         
@@ -427,7 +428,8 @@ namespace Manager.ViewModels
                 if (auxSqlStatement == null)
                     auxSqlStatement = sqlStatement;
 
-                var finalString = auxSqlStatement.ToLower().Split(splitString, StringSplitOptions.RemoveEmptyEntries);
+                var finalString = auxSqlStatement.ToLower().Split(splitString, StringSplitOptions.None);
+                finalString = finalString.Skip(finalString[0].Length == 0 ? 1 : 0).ToArray();
 
                 if (finalString.Length < 2)
                 {
@@ -451,7 +453,7 @@ namespace Manager.ViewModels
                     }
                     catch (Exception) { }
                 }
-                finalSqlStatement = finalSqlStatement.Remove(finalSqlStatement.Count() - 1);
+                finalSqlStatement = finalSqlStatement.TrimEnd(',');
                 finalSqlStatement += FROM + finalString[1]; //main table
 
                 for (int i = 2; i < finalString.Length; i++)
@@ -524,9 +526,9 @@ namespace Manager.ViewModels
             Table primaryKeyTable = ModelRepository.GetModel<Table>(t => t.IDTabla.Equals(primaryKeyTableId));
             string primaryKeyFieldString = ModelRepository.GetModel<Field>(f => f.IDCampo.Equals(primaryKeyField)).DescCampo;
 
-            // The copy number is how many designers already use this table, so the first join of a
+            // The copy number is one more than the highest copy already using this table, so the first join of a
             // table gets 0 and no alias, and each later one is written as "table as Name".
-            int copyNumber = TableDesigners.OfType<TableDesigner>().Count(x => Equals(x.Table, primaryKeyTable));
+            int copyNumber = TableDesigners.OfType<TableDesigner>().Where(x => Equals(x.Table, primaryKeyTable)).Select(x => x.CopyNumber + 1).DefaultIfEmpty(0).Max();
             var tableDesigner = new TableDesigner(primaryKeyTable) { IsMainEntity = false, CopyNumber = copyNumber, RelationID = relationId };
             string tableName = tableDesigner.Name;
 
@@ -747,8 +749,8 @@ namespace Manager.ViewModels
         }
         
         /// <summary>
-        /// Everything but the keywords stays lower case. At least a column list and a main table
-        /// are needed, or parts[1] is out of range. A segment holding " = " is a join condition and
+        /// Everything but the keywords stays lower case. A main table is needed, or parts[1] is out
+        /// of range; the column list may be empty. A segment holding " = " is a join condition and
         /// gets ON, and any other segment gets LEFT OUTER JOIN. The trailing space kept on each
         /// segment is what separates it from the next keyword, e.g. "select t.* from t left outer
         /// join u on t.a = u.b" becomes "SELECT t.* FROM t LEFT OUTER JOIN u ON t.a = u.b".
@@ -756,7 +758,8 @@ namespace Manager.ViewModels
         private string BeautifySqlStatement(string sqlStatement) //Capitalize reserved words
         {
             string[] splitString = new string[] { SELECT, FROM, LEFTOUTERJOIN, ON };
-            var parts = sqlStatement.ToLower().Split(splitString, StringSplitOptions.RemoveEmptyEntries);
+            var parts = sqlStatement.ToLower().Split(splitString, StringSplitOptions.None);
+            parts = parts.Skip(parts[0].Length == 0 ? 1 : 0).ToArray();
 
             string newStatement = SELECT.ToUpper() + parts[0] + FROM.ToUpper() + parts[1];
 
