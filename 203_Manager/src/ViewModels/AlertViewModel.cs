@@ -124,7 +124,7 @@ namespace Manager.ViewModels
             if (alert == null) return;
 
             if (MessageBox.Show(LocalisationProvider.GetLocalisedMessage(Manager.Properties.MessageResources.ConfirmDeleteElement),
-                LocalisationProvider.GetLocalisedText(Manager.Properties.TextResources.Delete + " " + alert.Description), MessageBoxButton.YesNo) != MessageBoxResult.Yes) return;
+                LocalisationProvider.GetLocalisedText(Manager.Properties.TextResources.Delete) + " " + alert.Description, MessageBoxButton.YesNo) != MessageBoxResult.Yes) return;
 
             ModelRepository.DeleteModel(alert);
             // A new, unsaved alert only needs removing locally. An existing one also requires a
@@ -329,7 +329,9 @@ namespace Manager.ViewModels
                 {
                     this.Recipients.Clear();
                 }
+                OnPropertyChanged(() => AlertTypeEmailMessage);
                 OnPropertyChanged(() => AlertTypeEmail);
+                OnPropertyChanged(() => AlertTypeMessage);
             }
         }
         private AlertType AlertType
@@ -583,9 +585,9 @@ namespace Manager.ViewModels
             set
             {
                 AlertModel.AssemblyName = value;
-                // A new assembly invalidates the previously listed classes and any class already
-                // chosen, so both are reset.
-                ClassItemsSource = null;
+                // A new assembly replaces the previously listed classes with its own and resets
+                // any class already chosen.
+                ClassItemsSource = GetAssemblyClasses(value);
                 ClassFullName = null;
                 OnPropertyChanged(() => AssemblyName);
             }
