@@ -101,10 +101,9 @@ namespace Manager.ViewModels {
         public int HostChannel {
             get { return Data.HostChannel ?? -1; }
             set {
-                // Comparing the nullable with -1 is false when Data.HostChannel is null, so
-                // picking -1 again while it is already null still passes this check and raises a
-                // notification.
-                if (Data.HostChannel == value) return;
+                // A null Data.HostChannel compares as -1, so picking -1 again while it is already
+                // null returns here without a notification.
+                if ((Data.HostChannel ?? -1) == value) return;
                 if (value == -1)
                     Data.HostChannel = null;
                 else
