@@ -382,9 +382,8 @@ namespace Manager.ViewModels
             }
             set
             {
-                if (value == null) return;
-                // Any other value must be a menu Guid, or the cast throws. The setter does not
-                // check for a selected database, unlike the other properties.
+                if (value == null || this.SelectedDatabase == null) return;
+                // Any other value must be a menu Guid, or the cast throws.
                 if (value == Nothing.Value)
                 {
                     this.SelectedDatabase.MenuID = null;
