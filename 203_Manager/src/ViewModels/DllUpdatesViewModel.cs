@@ -278,6 +278,7 @@ namespace Manager.ViewModels
             ClearLocalItems();
             // Reloads the server files for the kind on screen so they show the update.
             ItemSourceServer = _model.RemoteServerLibraries((ExpertisFileType)SelectedFileType.Value);
+            this.DataList = CollectionViewSource.GetDefaultView(ItemSourceServer) as ListCollectionView;
             this.UICursor = System.Windows.Input.Cursors.Arrow;
         }
 
