@@ -174,10 +174,9 @@ namespace Manager.ViewModels
             {
                 return;
             }
-            // The dialog caption text is built by joining the resource key with the item name
-            // before the lookup, not by appending the name to the localised text.
+            // The dialog caption text is built by appending the item name to the localised text.
             if (DataList != null &&
-                       MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.ConfirmDeleteElement), LocalisationProvider.GetLocalisedText(TextResources.Delete + " " + current.Name), MessageBoxButton.YesNo) == MessageBoxResult.Yes)
+                       MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.ConfirmDeleteElement), LocalisationProvider.GetLocalisedText(TextResources.Delete) + " " + current.Name, MessageBoxButton.YesNo) == MessageBoxResult.Yes)
             {
                 // The row is removed from the view first and then deleted in the repository.
                 // Nothing is changed if the user answers No.
