@@ -69,6 +69,11 @@ namespace Manager.ViewModels
         /// </summary>
         protected virtual void ApplyFilter()
         {
+            if (this.Filter == null)
+            {
+                return;
+            }
+
             // This updates the text on the shared filter; the view predicate below checks this
             // model's own FilterText.
             this.Filter.FilterText = (FilterText == null) ? null : FilterText.ToLower();
@@ -189,9 +194,13 @@ namespace Manager.ViewModels
             switch (obj.ToString())
             {
                 case "Copy":
-                    // Requires a selected item with a public Name property; otherwise this throws.
-                    var pi = SelectedItem.GetType().GetProperty("Name", BindingFlags.Public | BindingFlags.Instance);
-                    Clipboard.SetText(pi.GetValue(SelectedItem, null).ToString());
+                    // Requires a selected item with a public Name property; otherwise nothing is copied.
+                    var pi = SelectedItem == null ? null : SelectedItem.GetType().GetProperty("Name", BindingFlags.Public | BindingFlags.Instance);
+                    var name = pi == null ? null : pi.GetValue(SelectedItem, null);
+                    if (name != null)
+                    {
+                        Clipboard.SetText(name.ToString());
+                    }
                     break;
                 default:
                     base.OnExecuteCommand(obj);
