@@ -417,6 +417,8 @@ namespace Manager.ViewModels
                 Actions.Clear();
             if (Entities != null)
                 Entities.Clear();
+            if (Users != null)
+                Users.Clear();
             #endregion
         }
 
