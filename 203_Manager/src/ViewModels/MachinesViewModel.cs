@@ -62,6 +62,9 @@ namespace Manager.ViewModels
                 if (value == null)
                     return;
 
+                if (SelectedMachine == null)
+                    return;
+
                 // This is a reference comparison with the sentinel key placed first in Users.
                 if (value == Nothing.Value)
                     SelectedMachine.UserID = null;
@@ -89,6 +92,8 @@ namespace Manager.ViewModels
         protected override void OnSelectedItemChanged()
         {
             base.OnSelectedItemChanged();
+
+            _isValidMachineName = true;
 
             OnPropertyChanged(() => MachineDescription);
 
@@ -347,8 +352,8 @@ namespace Manager.ViewModels
         /// </summary>
         public override string ValidateProperty(string propertyName)
         {
-            if (!_isValidMachineName)
-                return ValidationError;
+            if (!_isValidMachineName && (propertyName == null || propertyName == "MachineDescription"))
+                return ValidationError = LocalisationProvider.GetLocalisedText(TextResources.MachineNameExists);
 
             ValidationError = null;
 
