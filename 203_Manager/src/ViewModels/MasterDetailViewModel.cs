@@ -192,7 +192,7 @@ namespace Manager.ViewModels
             if (DataList == null ||
                 MessageBox.Show(LocalisationProvider.GetLocalisedMessage(
                     Properties.MessageResources.ConfirmDeleteElement), LocalisationProvider.GetLocalisedText(
-                        TextResources.Delete + " " + uiModel.Name), MessageBoxButton.YesNo) != MessageBoxResult.Yes)
+                        TextResources.Delete) + " " + uiModel.Name, MessageBoxButton.YesNo) != MessageBoxResult.Yes)
                 return;
 
             // The row leaves the view before the data is deleted in the repository and the change
