@@ -807,8 +807,11 @@ namespace Manager.ViewModels
 
         private void ReorderHiddenPrograms(MenuItemProgramUIModel program, int order)
         {
+            // Only hidden rows in the working menu or in menus inheriting it are updated.
+            var menuIds = GetInheritedMenus(WorkingTreeElementRootTreeNode.MenuItemID);
+            menuIds.Add(WorkingTreeElementRootTreeNode.MenuItemID);
             var hidedPrograms = ModelRepository.GetList<MenuItemProgram>(ch =>
-                ch.ProgramID == program.ProgramID && ch.Hide && ch.MenuItemID.Equals(program.MenuItemID));
+                ch.ProgramID == program.ProgramID && ch.Hide && ch.MenuItemID.Equals(program.MenuItemID) && menuIds.Contains(ch.MainMenuItemID));
             foreach (var hidedProgram in hidedPrograms)
             {
                 hidedProgram.Order = order;
@@ -1187,9 +1190,11 @@ namespace Manager.ViewModels
             child.Order = order;
             // Hidden override rows for the same child must carry the same order as the visible
             // link, otherwise a hidden item would reappear at a different position when unhidden.
-            // The match is by child id only, so every hidden row for this child across all menus
-            // is updated.
-            var hidedChild = ModelRepository.GetList<MenuItemChildren>(ch => ch.ChildMenuItemID == ownID && ch.Hide);
+            // Only hidden rows for this child under the same parent, in the working menu or in
+            // menus inheriting it, are updated.
+            var menuIds = GetInheritedMenus(WorkingTreeElementRootTreeNode.MenuItemID);
+            menuIds.Add(WorkingTreeElementRootTreeNode.MenuItemID);
+            var hidedChild = ModelRepository.GetList<MenuItemChildren>(ch => ch.ChildMenuItemID == ownID && ch.MenuItemID == parentID && ch.Hide && menuIds.Contains(ch.MainMenuItemID));
             foreach (var hidedChildren in hidedChild)
             {
                 hidedChildren.Order = order;
@@ -1903,7 +1908,8 @@ namespace Manager.ViewModels
 
         /// <summary>
         /// Clears the hidden state of every hidden ancestor, up to the root, so that an item added
-        /// under it becomes visible. The hide row is removed because IsHidden is set false first.
+        /// under it becomes visible. The hide row is removed while IsHidden is still true, and the
+        /// flag is cleared afterwards.
         /// </summary>
         private void SetVisibilityToParents(TreeNodeViewModel parent)
         {
@@ -1911,8 +1917,8 @@ namespace Manager.ViewModels
             {
                 if (parent.Node.IsHidden)
                 {
-                    parent.Node.IsHidden = false;
                     ManageHiddenChild(parent);
+                    parent.Node.IsHidden = false;
                 }
 
                 SetVisibilityToParents(parent.Parent);
