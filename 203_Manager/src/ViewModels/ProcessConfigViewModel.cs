@@ -269,7 +269,7 @@ namespace Manager.ViewModels
         {
             // The chosen task comes back through the callback, which then records the insertion
             // and closes this workspace.
-            ExtensionHelper.SelectTask(InsertFirstTask, this);
+            ExtensionHelper.SelectTask(InsertFirstTask, Workspace);
         }
 
         private void InsertFirstTask(ProcessData taskInfo)
