@@ -341,7 +341,7 @@ namespace Manager.ViewModels
             var pendingChanges = ModelRepository.GetList<ProcessData>(item => item.AfterTask == SelectedProcess.ProcessID || item.BeforeTask == SelectedProcess.ProcessID);
             if (pendingChanges != null && pendingChanges.Count() > 0)
             {
-                MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.ProcessDeleteWarning), LocalisationProvider.GetLocalisedText(TextResources.Delete + " " + data.ProcessID), MessageBoxButton.OK, MessageBoxImage.Warning);
+                MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.ProcessDeleteWarning), LocalisationProvider.GetLocalisedText(TextResources.Delete) + " " + data.ProcessID, MessageBoxButton.OK, MessageBoxImage.Warning);
                 return;
             }
             base.DeleteCurrentSelectedItem();
@@ -385,11 +385,10 @@ namespace Manager.ViewModels
             if (SelectedTask != null && SelectedTask.ChangeType.HasValue)
             {
                 ProcessTaskChange taskChange;
-                // A first or last insertion is found by process and change type alone, so if a
-                // process has several, the lookup matches any one of them.
+                // A first or last insertion is found by process, change type and inserted task.
                 if (SelectedTask.ChangeType == TaskChangeType.InsertFirst || SelectedTask.ChangeType == TaskChangeType.InsertLast)
                 {
-                    taskChange = ModelRepository.GetModel<ProcessTaskChange>(ptc => ptc.ProcessID == SelectedProcess.ProcessID && ptc.ChangeType == (int)SelectedTask.ChangeType.Value);
+                    taskChange = ModelRepository.GetModel<ProcessTaskChange>(ptc => ptc.ProcessID == SelectedProcess.ProcessID && ptc.ChangeType == (int)SelectedTask.ChangeType.Value && ptc.TaskID == SelectedTask.TaskID);
                 }
                 else if (SelectedTask.ChangeType == TaskChangeType.Disable)
                 {
@@ -399,7 +398,7 @@ namespace Manager.ViewModels
                 }
                 else
                 {
-                    taskChange = ModelRepository.GetModel<ProcessTaskChange>(ptc => ptc.ProcessID == SelectedProcess.ProcessID && ptc.ChangeType == (int)SelectedTask.ChangeType.Value && ptc.RelativeTaskID == SelectedTask.RelativeTaskID);
+                    taskChange = ModelRepository.GetModel<ProcessTaskChange>(ptc => ptc.ProcessID == SelectedProcess.ProcessID && ptc.ChangeType == (int)SelectedTask.ChangeType.Value && ptc.RelativeTaskID == SelectedTask.RelativeTaskID && ptc.TaskID == SelectedTask.TaskID);
                 }
                 if (taskChange != null)
                 {
