@@ -166,10 +166,10 @@ namespace Manager.ViewModels
 
             if (type == null) return;
 
-            if (type == typeof(ProgramUIModel) && (SelectedReport != null))
+            if (type == typeof(ProgramUIModel) && (SelectedReport != null) && (SelectedProgram != null))
             {
-                // This branch checks SelectedReport but not SelectedProgram, so it relies on a
-                // program row being selected when this runs.
+                // This branch checks both SelectedReport and SelectedProgram, so it runs only
+                // when a program row is selected.
                 ProgramReport report = ModelRepository.GetModel<ProgramReport>(pr => pr.IDInforme == SelectedReport.ReportID && pr.IDPrograma == SelectedProgram.ProgramID);
                 // When no link row matches, the method returns here, so the group branch below is
                 // skipped too.
@@ -179,10 +179,10 @@ namespace Manager.ViewModels
                 AppManager.NotifyDataChanged();
             }
 
-            if (type == typeof(GroupUIModel) && (SelectedGroup != null))
+            if (type == typeof(GroupUIModel) && (SelectedGroup != null) && (SelectedReport != null))
             {
-                // This branch checks SelectedGroup but not SelectedReport, so it relies on a
-                // report being selected.
+                // This branch checks both SelectedGroup and SelectedReport, so it runs only when
+                // a report is selected.
                 GroupReport report = ModelRepository.GetModel<GroupReport>(gr => gr.IDGrupo == SelectedGroup.GroupID && gr.IDInforme == SelectedReport.ReportID);
                 if (report == null) return;
                 ModelRepository.DeleteModel(report);
