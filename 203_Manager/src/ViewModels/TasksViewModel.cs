@@ -324,7 +324,7 @@ namespace Manager.ViewModels
             {
                 if (OriginalMethodName == value)
                     return;
-                SelectedTask.MethodName = value;
+                SelectedTask.OriginalMethodName = value;
                 NotifyDataChanged(()=>OriginalMethodName);
             }
         }
@@ -337,7 +337,7 @@ namespace Manager.ViewModels
             {
                 if (OriginalClassFullName == value)
                     return;
-                SelectedTask.ClassFullName = value;
+                SelectedTask.OriginalClassFullName = value;
                 NotifyDataChanged(()=>OriginalClassFullName);
             }
         }
@@ -350,7 +350,7 @@ namespace Manager.ViewModels
             {
                 if (OriginalAssemblyName == value)
                     return;
-                SelectedTask.AssemblyName = value;
+                SelectedTask.OriginalAssemblyName = value;
                 NotifyDataChanged(()=>OriginalAssemblyName);
             }
         }
