@@ -177,7 +177,7 @@ namespace Manager.ViewModels
             if (this.SelectedText == null) return;
             if (this.DataList != null &&
                 System.Windows.MessageBox.Show(LocalisationProvider.GetLocalisedMessage(MessageResources.ConfirmDeleteElement),
-                                LocalisationProvider.GetLocalisedText(TextResources.Delete + " " + SelectedText.Name),
+                                LocalisationProvider.GetLocalisedText(TextResources.Delete) + " " + SelectedText.Name,
                                 System.Windows.MessageBoxButton.YesNo) == System.Windows.MessageBoxResult.Yes)
             {
                 this.DeleteTranslations();
