@@ -49,12 +49,13 @@ namespace Manager.Views
 
         public static string GetColor(DependencyObject obj)
         {
-            return (string)obj.GetValue(ColorProperty);
+            int? color = (int?)obj.GetValue(ColorProperty);
+            return color == null ? null : color.Value.ToString();
         }
 
         public static void SetColor(DependencyObject obj, string value)
         {
-            obj.SetValue(ColorProperty, value);
+            obj.SetValue(ColorProperty, value == null ? (int?)null : int.Parse(value));
         }
 
         private static void OnColorChanged(DependencyObject sender, DependencyPropertyChangedEventArgs e)
