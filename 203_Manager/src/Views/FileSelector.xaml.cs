@@ -51,8 +51,9 @@ namespace Manager.Views
 
 		private void ClearButton_Click(object sender, RoutedEventArgs e)
 		{
-			// Only Text is cleared, so FullFileName still holds the last chosen path.
+			// Both Text and FullFileName are cleared, so no previously chosen path remains.
 			this.Text = null;
+			this.FullFileName = null;
 		}
 
 		#endregion
