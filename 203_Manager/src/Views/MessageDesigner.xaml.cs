@@ -181,6 +181,7 @@ namespace Manager.Views {
 
             MessageDesigner messageDesigner = (MessageDesigner)sender;
             ObservableCollection<DesignAlertTable> tableCollection = messageDesigner.ForeignKeyTables;
+            if (tableCollection == null) return;
 
             //Si se eligio on_delete se desactiva la selección de datos antes.
             if ((AlertTrigger)e.NewValue == AlertTrigger.Delete) {
@@ -410,7 +411,8 @@ namespace Manager.Views {
 				}
 				AppManager.NotifyAlertDesignerChanged();
 			}
-			catch (Exception) {
+			catch (Exception ex) {
+				MessageBox.Show(ex.Message);
 			}
 		}
         #endregion
@@ -442,11 +444,12 @@ namespace Manager.Views {
 			StringBuilder arrayAlias = new StringBuilder();
 			if (tableList != null && tableList.Count > 0) 
 				foreach (DesignAlertTable table in tableList) {
-					// Aliases without '_', such as the main table's, add nothing. The text after
-					// the first '_' must parse as an integer in GetLastAliasNumber.
+					// Aliases without '_', such as the main table's, add nothing. Only a text after
+					// the last '_' that parses as an integer is added for GetLastAliasNumber.
 					alias = table.Alias.Split('_');
-					if (alias.Length > 1) {
-						arrayAlias.Append(alias[1]);
+					int number;
+					if (alias.Length > 1 && int.TryParse(alias[alias.Length - 1], out number)) {
+						arrayAlias.Append(alias[alias.Length - 1]);
 						arrayAlias.Append(';');
 					}
 				}
