@@ -68,12 +68,11 @@ namespace Manager.Views
         }
 
         /// <summary>
-        /// Raised only when both key ends are known; Relation.Value throws if Relation is null
-        /// while the key fields are set.
+        /// Raised only when both key ends and the relation are known.
         /// </summary>
         private void OnForeignKeyDoubleClick(FieldDesigner field)
         {
-            if (field.PrimaryKeyField != null && field.PrimaryKeyTable != null)
+            if (field.PrimaryKeyField != null && field.PrimaryKeyTable != null && field.Relation != null)
             {
                 this.RaiseEvent(new AlertHelper.ForeignKeyRoutedEventArgs(ForeignKeyDoubleClickEvent)
                 {
