@@ -12,6 +12,8 @@ namespace Xades
     /// </summary>
     class CertificateValues
     {
+        private XmlElement certificateValuesNode;
+
         /// <summary>
         /// La "invocación" a un CertificateValues, añadiendo todos los certificados de la cadena de certificación, lo añadimos 
         /// </summary>
@@ -34,6 +36,7 @@ namespace Xades
             string prefix = Consts.URI_ETSI;
             //Elemento CertificateValues
             XmlElement xmlCertificateValues = xmlDoc.CreateElement(Consts.CertificateValues, prefix);
+            certificateValuesNode = xmlCertificateValues;
             //Se asigna a Id CertificateValues
             XmlAttribute xmlID = xmlDoc.CreateAttribute(Consts.Id);
             // The Id value equals the element's local name, so every call gives the same Id;
@@ -79,9 +82,9 @@ namespace Xades
             xmlEncapsulateX509Certificate.InnerText = value;
 
             //Si en el documento existe el nodo de CertificateValues
-            XmlElement nodoElement = (XmlElement)xmlDoc.DocumentElement.GetElementsByTagName(Consts.CertificateValues).Item(0);
-            // This picks the first CertificateValues in document order, which is the one just
-            // appended only if the document held none before.
+            XmlElement nodoElement = certificateValuesNode;
+            // This uses the CertificateValues element created in addCertificateValues; the
+            // lookup below runs only if none was created.
             if (nodoElement == null)
             {
                 nodoElement = (XmlElement)xmlDoc.DocumentElement.GetElementsByTagName("xades:" + Consts.CertificateValues).Item(0);
