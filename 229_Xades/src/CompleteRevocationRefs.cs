@@ -90,14 +90,14 @@ namespace Xades
             }
             else
             {
-                for (int i = 0; i < listaOCSP.Count; i++)
-                {
-                    addOCSPRef(xmlDoc, listaOCSP.ElementAt(i));
-                }
-
                 for (int i = 0; i < listaCRL.Count; i++)
                 {
                     addCRLRef(xmlDoc, listaCRL.ElementAt(i));
+                }
+
+                for (int i = 0; i < listaOCSP.Count; i++)
+                {
+                    addOCSPRef(xmlDoc, listaOCSP.ElementAt(i));
                 }
             }
         }
@@ -120,7 +120,10 @@ namespace Xades
                     {
                         WebRequest req = WebRequest.Create(listaHosting.ElementAt(i));
                         req.Timeout = 25000;
-                        tmp = Utils.ReadFully(req.GetResponse().GetResponseStream(), 0);
+                        using (WebResponse resp = req.GetResponse())
+                        {
+                            tmp = Utils.ReadFully(resp.GetResponseStream(), 0);
+                        }
                         Org.BouncyCastle.X509.X509Crl crl = new X509CrlParser().ReadCrl(tmp);
                         listaCRL.Add(crl);
                         return true;
@@ -241,6 +244,7 @@ namespace Xades
                     }
                     if (!encontrado)
                     {
+                        root.Close();
                         throw new System.Exception("No se ha encontrado el certificado Raiz de CA FNMT");
                     }
 
@@ -284,16 +288,23 @@ namespace Xades
                         outputStream.Write(requestBytes, 0, requestBytes.Length);
                         outputStream.Close();
 
-                        Stream inputStream = webRequest.GetResponse().GetResponseStream();
                         MemoryStream mout = new MemoryStream();
-                        byte[] requestBuffer = new byte[1024];
-                        int responseSize = inputStream.Read(requestBuffer, 0, requestBuffer.Length);
-                        while (responseSize > 0)
+                        using (WebResponse webResponse = webRequest.GetResponse())
+                        using (Stream inputStream = webResponse.GetResponseStream())
                         {
-                            mout.Write(requestBuffer, 0, responseSize);
-                            responseSize = inputStream.Read(requestBuffer, 0, requestBuffer.Length);
+                            byte[] requestBuffer = new byte[1024];
+                            int responseSize = inputStream.Read(requestBuffer, 0, requestBuffer.Length);
+                            while (responseSize > 0)
+                            {
+                                mout.Write(requestBuffer, 0, responseSize);
+                                responseSize = inputStream.Read(requestBuffer, 0, requestBuffer.Length);
+                            }
                         }
                         ocspResponse = new OcspResp(mout.ToArray());
+                        if (ocspResponse.Status != OcspRespStatus.Successful)
+                        {
+                            throw new System.Exception(Consts.ErrorCheckOnLineOCSP);
+                        }
 
                         listaOCSP.Add(ocspResponse);
                         return true;
@@ -323,7 +334,18 @@ namespace Xades
         private void addOCSPOrCRLList(X509Certificate2 certificado)
         {
             bool existeOCSP = false;
-            existeOCSP = addOCSPList(certificado);
+            try
+            {
+                existeOCSP = addOCSPList(certificado);
+            }
+            catch (Exception)
+            {
+                if (!addCRLList(certificado))
+                {
+                    throw;
+                }
+                return;
+            }
             if (!existeOCSP)
             {
                 addCRLList(certificado);
