@@ -96,7 +96,7 @@ namespace Xades{
                 for (int i = 0; i < atts.Count; i++)
                     tmp += atts[i];
                 tmp +=
-                    ">" + elemtmp.ChildNodes[0].OuterXml + "</SignatureTimeStamp>";
+                    ">" + elemtmp.InnerXml + "</SignatureTimeStamp>";
                 doc.LoadXml(tmp);
                 t.LoadInput(doc);
                 Stream s = (Stream)t.GetOutput();
@@ -151,7 +151,7 @@ namespace Xades{
             }
             //Ya tenemos el string, entonces hacemos la llamada al timestamp
             string comp = strSigValue + strSigTS + strSigCompleteCert + strSigRevocation;
-            ASCIIEncoding ascEncoding = new ASCIIEncoding();
+            UTF8Encoding ascEncoding = new UTF8Encoding(false);
             TimeStampResponse tsr = Utils.getTSResponse(Utils.getSHA1(ascEncoding.GetBytes(comp)),user,password,urlTSA);
             if (tsr != null)
             {
