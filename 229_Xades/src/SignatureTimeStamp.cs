@@ -107,13 +107,14 @@ namespace Xades
             if (haveXadesNamespace == true)
             {
                 traza1SignatureValue = signatureValue.OuterXml;
-                int index = traza1SignatureValue.IndexOf(">") - 1;
+                int index = traza1SignatureValue.IndexOf(">");
                 string insertText = "";
                 for(int i = 0; i < attributes.Count; i++)
                 {
-                    insertText += attributes[i];
+                    if (!traza1SignatureValue.Contains(attributes[i]))
+                        insertText += attributes[i];
                 }
-                traza1SignatureValue.Insert(index, insertText);
+                traza1SignatureValue = traza1SignatureValue.Insert(index, insertText);
             }
             else
             {
