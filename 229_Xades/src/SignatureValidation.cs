@@ -167,6 +167,10 @@ namespace Xades{
                             }
                         }
                     }
+                    if (!encontrado)
+                    {
+                        throw new Exception(Consts.ErrorCertificateValues);
+                    }
                 }
                 catch (Exception ex)
                 {
@@ -223,6 +227,14 @@ namespace Xades{
                     for (int i = 0; i < listaOCSPRevocationValues.Count; i++){
                         BasicOcspResp bor = (BasicOcspResp)listaOCSPRevocationValues.ElementAt(i).GetResponseObject();
                         X509Certificate2 cert = new X509Certificate2(((BasicOcspResp)bor).GetCerts()[0].GetEncoded());
+                        if (!listaCertificateValues.Any(c => Utils.VerificarFirmaOCSP(bor, Utils.ReadCertificate(c)))) {
+                            throw new Exception(Consts.ErrorRevocaionsRefs);
+                        }
+                        foreach (SingleResp singleResp in bor.Responses) {
+                            if (singleResp.GetCertStatus() is RevokedStatus) {
+                                throw new Exception(Consts.CertificateNotValid);
+                            }
+                        }
                         for (int j = 0; j < listaCertificateValues.Count; j++) {
                             if (listaCertificateValues.ElementAt(j).Issuer.Equals(cert.Issuer)) {
                                 DateTime dtOCSP = Convert.ToDateTime(bor.ProducedAt.ToString("yyyy-MM-ddTHH:mm:ss"));
@@ -234,6 +246,23 @@ namespace Xades{
                                 comprobado = true;
                                 break;
                             }
+                        }
+                    }
+                    X509CertificateParser crlCertParser = new X509CertificateParser();
+                    foreach (X509Crl crlRev in listaCRLRevocationValues){
+                        bool firmaCrlComprobada = false;
+                        foreach (X509Certificate2 certRev in listaCertificateValues){
+                            Org.BouncyCastle.X509.X509Certificate bcCert = crlCertParser.ReadCertificate(certRev.Export(X509ContentType.Cert));
+                            if (bcCert.IssuerDN.Equivalent(crlRev.IssuerDN) && crlRev.IsRevoked(bcCert)){
+                                throw new Exception(Consts.CertificateNotValid);
+                            }
+                            if (bcCert.SubjectDN.Equivalent(crlRev.IssuerDN)){
+                                crlRev.Verify(bcCert.GetPublicKey());
+                                firmaCrlComprobada = true;
+                            }
+                        }
+                        if (!firmaCrlComprobada){
+                            throw new Exception(Consts.ErrorRevocaionsRefs);
                         }
                     }
                     if (comprobado == false){
@@ -371,7 +400,7 @@ namespace Xades{
             } catch (Exception ex) {
                 throw new Exception(Consts.MalformedTimeStampSARTS);
             }
-            if (timeStampTime >= DateTime.Now) {
+            if (timeStampTime >= DateTime.UtcNow) {
                 throw new Exception(Consts.TimeStampSARTSNotValid);
             }
         }
@@ -394,7 +423,7 @@ namespace Xades{
             } catch (Exception ex) {
                 throw new Exception(Consts.MalformedTimeStampSTS);
             }
-            if (timeStampTime >= DateTime.Now) {
+            if (timeStampTime >= DateTime.UtcNow) {
                 throw new Exception(Consts.TimeStampSTSNotValid);
             }
         }
