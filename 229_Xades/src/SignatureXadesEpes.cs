@@ -53,10 +53,10 @@ namespace Xades
                     KeyInfo keyInfo = getKeyInfo(certificado);
 
                     XmlDocument docSignedProperties1 = new XmlDocument();
-                    // The first copy is built with namespaces true only when enveloped; that pass
-                    // stamps the signing time and keeps it in fecha. The second copy is always
-                    // built with namespaces false, so it reuses fecha and its SigningTime matches
-                    // the first copy. Building the second copy first would leave its time empty.
+                    // The first copy is built with namespaces true only when enveloped; that pass,
+                    // or a detached one that finds fecha empty, stamps the signing time and keeps
+                    // it in fecha. The second copy is always built with namespaces false, so it
+                    // reuses fecha and its SigningTime matches the first copy.
                     XmlElement xadesSignedProperties1 = getXmlSignedProperties_Epes(docSignedProperties1, certificado, role, !detached, xmlDoc);
                     docSignedProperties1.AppendChild(xadesSignedProperties1);
 
@@ -184,7 +184,7 @@ namespace Xades
 
                     DataObject obj = getObjectSignedProperties(docSignedProperties2);
 
-                    sign(xmlDoc, uriDoc, docSignedProperties1, certificado, keyInfo, obj, detached, aplicacion);
+                    sign(xmlDoc, uriDoc, docSignedProperties1, certificado, keyInfo, obj, aplicacion, detached);
                     Correcto = true;
                 }
             }
@@ -343,11 +343,11 @@ namespace Xades
             XmlElement signingTime = doc.CreateElement(Consts.SigningTime, uriEtsi);
 
             XmlAttribute digestMethod_att1 = doc.CreateAttribute(Consts.Algorithm);
-            // With namespaces true, the time is taken fresh and stored. With namespaces false, the
-            // stored value is reused, so this order depends on the caller building the true copy
-            // first. The format gives local time with its offset, in the form
+            // With namespaces true, or when no time is stored yet, the time is taken fresh and
+            // stored. Otherwise the stored value is reused, so both copies share one time. The
+            // format gives local time with its offset, in the form
             // yyyy-MM-ddTHH:mm:ss+hh:mm.
-            if (namespaces)
+            if (namespaces || string.IsNullOrEmpty(fecha))
             {
                 signingTime.InnerText = System.DateTime.Now.ToString("yyyy-MM-ddTHH:mm:sszzz");
                 fecha = signingTime.InnerText;
