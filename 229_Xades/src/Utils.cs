@@ -38,7 +38,10 @@ namespace Xades
                         var req =
                             WebRequest.Create(itemsList.ElementAt(i));
                         req.Timeout = 25000;
-                        crldata = ReadFully(req.GetResponse().GetResponseStream(), 0);
+                        using (var resp = req.GetResponse())
+                        {
+                            crldata = ReadFully(resp.GetResponseStream(), 0);
+                        }
                         var parser = new X509CrlParser();
                         X509Crl crl = parser.ReadCrl(crldata);
                         listaCRL.Add(crl);
@@ -90,16 +93,21 @@ namespace Xades
                         Stream requestStream = webRequest.GetRequestStream();
                         requestStream.Write(requestBytes, 0, requestBytes.Length);
                         requestStream.Close();
-                        Stream responseStream = webRequest.GetResponse().GetResponseStream();
                         var ms = new MemoryStream();
-                        var buffer = new byte[1024];
-                        var size = responseStream.Read(buffer, 0, buffer.Length);
-                        while (size > 0)
+                        using (var webResponse = webRequest.GetResponse())
+                        using (var responseStream = webResponse.GetResponseStream())
                         {
-                            ms.Write(buffer, 0, size);
-                            size = responseStream.Read(buffer, 0, buffer.Length);
+                            var buffer = new byte[1024];
+                            var size = responseStream.Read(buffer, 0, buffer.Length);
+                            while (size > 0)
+                            {
+                                ms.Write(buffer, 0, size);
+                                size = responseStream.Read(buffer, 0, buffer.Length);
+                            }
                         }
                         ocspResp = new OcspResp(ms.ToArray());
+                        if (ocspResp.Status != OcspRespStatus.Successful)
+                            throw new Exception(Consts.ErrorCheckOnLineOCSP);
                         listaOCSP.Add(ocspResp);
                         return true;
                     }
@@ -137,6 +145,7 @@ namespace Xades
 
                 if (!encontrado)
                 {
+                    store.Close();
                     store = new X509Store(StoreName.Root);
                     store.Open(OpenFlags.ReadOnly);
                     coleccion = store.Certificates.GetEnumerator();
@@ -152,6 +161,7 @@ namespace Xades
             }
             catch (Exception)
             {
+                store.Close();
                 throw new Exception(Consts.ErrorCheckCertificate);
             }
         }
@@ -233,12 +243,16 @@ namespace Xades
                 {
                     var req = WebRequest.Create(itemsList.ElementAt(i));
                     req.Timeout = 25000;
-                    crldata = ReadFully(req.GetResponse().GetResponseStream(), 0);
+                    using (var resp = req.GetResponse())
+                    {
+                        crldata = ReadFully(resp.GetResponseStream(), 0);
+                    }
 
                     try
                     {
                         var parser = new X509CrlParser();
                         var crl = parser.ReadCrl(crldata);
+                        crl.Verify(ReadCertificate(BuscarCertificado(certificado)).GetPublicKey());
 
                         var isRevoked = crl.IsRevoked(ReadCertificate(certificado));
                         var fechaFirma = ObtenerfechaFirma(xmlDoc);
@@ -270,12 +284,12 @@ namespace Xades
                 }
                 catch (Exception ex)
                 {
-                    if (i == itemsList.Count - 1 &&
-                        (ex.Message.Equals(Consts.ErrorCertificateRevokedDate) ||
-                         ex.Message.Equals(Consts.ErrorCertificateRevoked) ||
-                         ex.Message.Equals(Consts.ErrorNextUpdateCRL)))
+                    if (ex.Message.Equals(Consts.ErrorCertificateRevokedDate) ||
+                        ex.Message.Equals(Consts.ErrorCertificateRevoked) ||
+                        ex.Message.Equals(Consts.ErrorNextUpdateCRL))
                         throw ex;
-                    throw new Exception(Consts.ErrorCheckOnLineCRL);
+                    if (i == itemsList.Count - 1)
+                        throw new Exception(Consts.ErrorCheckOnLineCRL);
                 }
         }
 
@@ -310,6 +324,8 @@ namespace Xades
                 {
                     throw e;
                 }
+            else
+                throw new Exception(Consts.ErrorCheckOnLineOCSP);
         }
 
         public static List<string> getAIACRL(X509Certificate2 cert)
@@ -414,11 +430,11 @@ namespace Xades
                     while (enume.MoveNext())
                     {
                         var extension = enume.Current;
-                        if (extension.Oid.FriendlyName == "Uso de la clave")
+                        if (extension.Oid.Value == "2.5.29.15")
                         {
                             var keyUsage = (X509KeyUsageExtension) extension;
 
-                            if (Enum.IsDefined(keyUsage.KeyUsages.GetType(), X509KeyUsageFlags.DigitalSignature))
+                            if ((keyUsage.KeyUsages & X509KeyUsageFlags.DigitalSignature) != 0)
                                 listCertChain.Add(certs[i]);
                         }
                     }
@@ -531,14 +547,17 @@ namespace Xades
                 requestStream.Write(requestBytes, 0, requestBytes.Length);
                 requestStream.Close();
 
-                Stream responseStream = webRequest.GetResponse().GetResponseStream();
                 var ms = new MemoryStream();
-                var buffer = new byte[1024];
-                var size = responseStream.Read(buffer, 0, buffer.Length);
-                while (size > 0)
+                using (var webResponse = webRequest.GetResponse())
+                using (var responseStream = webResponse.GetResponseStream())
                 {
-                    ms.Write(buffer, 0, size);
-                    size = responseStream.Read(buffer, 0, buffer.Length);
+                    var buffer = new byte[1024];
+                    var size = responseStream.Read(buffer, 0, buffer.Length);
+                    while (size > 0)
+                    {
+                        ms.Write(buffer, 0, size);
+                        size = responseStream.Read(buffer, 0, buffer.Length);
+                    }
                 }
                 ocspResp = new OcspResp(ms.ToArray());
             }
@@ -594,7 +613,7 @@ namespace Xades
             }
         }
 
-        private static bool VerificarFirmaOCSP(BasicOcspResp basicResp, X509Certificate issuerCert)
+        internal static bool VerificarFirmaOCSP(BasicOcspResp basicResp, X509Certificate issuerCert)
         {
             try
             {
@@ -726,7 +745,7 @@ namespace Xades
             for (var i = 0; i < array.Length - 1; i++)
             {
                 if (i == 0)
-                    aux = array[i] + "=" + array[i + 1].Substring(0, array[i + 1].IndexOf(','));
+                    aux = array[i] + "=" + (array.Length == 2 ? array[i + 1] : array[i + 1].Substring(0, array[i + 1].IndexOf(',')));
                 else if (i == array.Length - 2)
                     aux = array[i].Substring(array[i].LastIndexOf(',') + 1) + "=" + array[i + 1];
                 else
@@ -865,7 +884,9 @@ namespace Xades
             }
             catch (Exception e)
             {
-                if (!e.Message.Equals(Consts.ErrorUnknownCertificate))
+                if (!e.Message.Equals(Consts.ErrorUnknownCertificate) &&
+                    !e.Message.Equals(Consts.ErrorCertificateRevoked) &&
+                    !e.Message.Equals(Consts.WarningSignatureValidCertificateRevoked))
                     try
                     {
                         ComprobarCRL(certificado, xmlDoc);
@@ -874,6 +895,8 @@ namespace Xades
                     {
                         throw ex;
                     }
+                else
+                    throw e;
             }
         }
 
