@@ -36,6 +36,7 @@ Public Class ActAlbaranV
         ' ShowDialog blocks, so the ticks are cleared and the list reloaded only after the result
         ' dialog is closed.
         frmDetalleActualizacion.ShowDialog()
+        frmDetalleActualizacion.Dispose()
 
 
         UnCheckAllRecords()
