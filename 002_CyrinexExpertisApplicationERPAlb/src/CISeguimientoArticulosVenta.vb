@@ -111,8 +111,8 @@ Public Class CISeguimientoArticulosVenta
         ' range. For example, 150 matches a line with NDesde 100 and NHasta 200. The
         ' Validating handler rejects non-numeric text before this conversion runs.
         If [Global].Length(txtNSeguimiento.Text) > 0 Then
-            e.Filter.Add("NDesde", FilterOperator.LessThanOrEqual, CType(txtNSeguimiento.Text, Integer))
-            e.Filter.Add("NHasta", FilterOperator.GreaterThanOrEqual, CType(txtNSeguimiento.Text, Integer))
+            e.Filter.Add("NDesde", FilterOperator.LessThanOrEqual, CType(txtNSeguimiento.Text, Double))
+            e.Filter.Add("NHasta", FilterOperator.GreaterThanOrEqual, CType(txtNSeguimiento.Text, Double))
         End If
 
         If [Global].Length(TxtLote.Text) > 0 Then
