@@ -141,6 +141,7 @@ Public Class EtiExpedicion
                     BultoYaGenerado = False
                     For Each drPack In dtLineaAbarBultos.Rows
                         'Buscamos el contador del Bulto para poder pintar el código de barra en sus etiquetas
+                        NumContador = 0
                         If Length(drBulto("IdContCodBarras")) > 0 Then
                             ' The current counter value goes on the label, and the stored counter
                             ' is raised by one and saved at once, once per label. Numbers are used
@@ -308,9 +309,9 @@ Public Class EtiExpedicion
                 ' taken from the same counter.
                 While Multiplicador >= 1
                     'Buscamos el contador del Bulto para poder pintar el código de barra en sus etiquetas
+                    NumContador = 0
                     If Length(dr("IdContCodBarras")) > 0 Then
                         dtContador = oContador.SelOnPrimaryKey(dr("IdContCodBarras"))
-                        NumContador = 0
                         If Not IsNothing(dtContador) AndAlso dtContador.Rows.Count > 0 Then
                             NumContador = dtContador.Rows(0)("Contador")
                             'Le incrementamos una unidad al actual
