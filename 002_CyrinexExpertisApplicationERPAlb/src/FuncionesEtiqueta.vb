@@ -166,6 +166,7 @@ Public Module FuncionesEtiqueta
                         ' label number, and then it is incremented and saved. This means one read
                         ' and one update per label. Example: with Contador at 120 and 3 labels,
                         ' the labels get 120, 121 and 122, and the counter is left at 123.
+                        IntNumEtiqueta = 0
                         If [Global].Length(DRow("IdContCodBarras") & String.Empty) > 0 Then
                             'A pelo porque no me da tiempo a bregar con actualizar en cascada..
                             DtContador = New Business.General.Contador().SelOnPrimaryKey(DRow("IdContCodBarras"))
@@ -354,6 +355,7 @@ Public Module FuncionesEtiqueta
                 For Each DRow As DataRow In DtBulto.Select
 
                     'A pelo porque no me da tiempo a bregar con actualizar en cascada..
+                    IntNumEtiqueta = 0
                     If [Global].Length(DRow("IdContCodBarras")) > 0 Then
                         DtContador = New Business.General.Contador().SelOnPrimaryKey(DRow("IDContCodBarras"))
                         IntNumEtiqueta = 0
@@ -532,6 +534,8 @@ Public Module FuncionesEtiqueta
             IntIDLinea = DtLineas.Rows(0)("IDLineaAlbaran")
             For Each DRLinea In DtLineas.Select("", "IDArticulo,Lote")
                 DRCabacera = DtAgrupado.NewRow
+                DRCabacera("IDArticulo") = DRLinea("IDArticulo")
+                DRCabacera("Lote") = DRLinea("Lote") & String.Empty
                 Bultos += DRLinea("NumEtiqueta")
                 DRCabacera("Bultos") = Bultos
                 DRCabacera("ContadorBultos") = Bultos

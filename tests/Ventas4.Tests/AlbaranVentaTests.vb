@@ -270,4 +270,11 @@
         Assert.AreEqual(1, New DataEngine().Filter("vFrmAlbaranVentaBultoContenedor", New NumberFilterItem("IDAlbaran", 990991), Nothing, Nothing, False, False).Rows.Count)
     End Sub
 
+    ' The box labels of AV-E099 (one article in boxes of 10 and 5) carry their packages' count (issue 80).
+    <Test()> Public Sub LasEtiquetasDeCajaLlevanElNumeroDeBultos()
+        Dim etiquetas As DataTable = Cyrinex.Expertis.Application.ERP.AlbaranVenta.FuncionesEtiqueta.DataTableEtiCaja(0, 990991)
+        Assert.AreEqual(3, etiquetas.Rows.Count)
+        CollectionAssert.DoesNotContain((From r As DataRow In etiquetas.Rows Select CInt(r("Bultos"))).ToList(), 0)
+    End Sub
+
 End Class
