@@ -259,7 +259,7 @@ Partial Public Class MntoAlbaranVenta
                     If ExpertisApp.GenerateMessage("Este Artículo es configurable. ¿Desea realizar su configuración.?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                         mintRow = GridLineaAlbaran.Row
                         mOriginalValueArticulo = CStr(GridLineaAlbaran.Value("IDArticulo"))
-                        mOriginalValueQServida = CInt(GridLineaAlbaran.Value("QServida"))
+                        mOriginalValueQServida = CDbl(GridLineaAlbaran.Value("QServida"))
 
                         mIDArticuloConfig = CStr(GridLineaAlbaran.Value("IDArticulo"))
                         ' The line is kept in edit until the configurator closes. The row,
@@ -284,7 +284,7 @@ Partial Public Class MntoAlbaranVenta
                 End If
 
 
-            Case "Cantidad", "QInterna"
+            Case "Cantidad", "QServida", "QInterna"
 
                 ' Only articles with a second unit that are not managed by lot or serial
                 ' number are checked here.

@@ -100,12 +100,7 @@ Partial Public Class MntoAlbaranVenta
     Protected mIDArticuloConfig As String
     Protected mblnAbrirEvaluador As Boolean
     Protected mOriginalValueArticulo As String
-    ''' <summary>
-    ''' This is an Integer. A Double assigned to it is rounded to the nearest whole number, with
-    ''' ties going to even, so 2.5 becomes 2 and 3.5 becomes 4. A value outside the Int32 range
-    ''' throws OverflowException.
-    ''' </summary>
-    Protected mOriginalValueQServida As Integer
+    Protected mOriginalValueQServida As Double
     ''' <summary>
     ''' The default is 0, which is also a valid first row index, so a 0 here does not by itself show
     ''' that no row was recorded.
