@@ -34,12 +34,12 @@ Partial Public Class MntoAlbaranVenta
             With Me.GridLineaAlbaran
                 Dim strNombreColumna As String
                 If .Row <> -1 Then
-                    ' A line that is not invoiced, or that is not yet posted while permanent
+                    ' A line that is invoiced, or that is already posted while permanent
                     ' inventory is on, only lets IDPedido and DescRefCliente through. A null
                     ' Contabilizado counts as posted here.
-                    If .GetValue("EstadoFactura") <> enumavlEstadoFactura.Facturado OrElse _
+                    If .GetValue("EstadoFactura") = enumavlEstadoFactura.Facturado OrElse _
                             (mblnGestionInventarioPermanente AndAlso _
-                            [Global].Nz(Me.GridLineaAlbaran.GetValue("Contabilizado"), enumContabilizado.Contabilizado) <> _
+                            [Global].Nz(Me.GridLineaAlbaran.GetValue("Contabilizado"), enumContabilizado.Contabilizado) = _
                             enumContabilizado.Contabilizado) Then
 
                         'Esto es para controlar el bloqueo de los albaranes, ademas tiene que ver con la ejecución de GuardarLineaAlbaran para controlar que no se cargan registros sin totalines
@@ -268,7 +268,7 @@ Partial Public Class MntoAlbaranVenta
                     Case .Columns("NumOferta").Position
                         CargarSearchOfertaComercialDetalle()
                     Case .Columns("SeguimientoTarifa").Position
-                        CargarSeguimientoTarifa(CType(Me.GridLineaAlbaran.GetValue(.Columns("SeguimientoTarifa").Position), String))
+                        CargarSeguimientoTarifa(CType(Me.GridLineaAlbaran.GetValue(.Columns("SeguimientoTarifa").Index), String))
                     Case .Columns("Revision").Position
 
                 End Select
@@ -292,6 +292,7 @@ Partial Public Class MntoAlbaranVenta
         ' child look stays.
         If mblnGestionInventarioPermanente AndAlso [Global].Nz(e.Row.Cells("Contabilizado").Value, enumContabilizado.NoContabilizado) <> enumContabilizado.NoContabilizado Then
             If Not e.Row.RowStyle Is Nothing Then
+                e.Row.RowStyle = New GridEXFormatStyle(e.Row.RowStyle)
                 e.Row.RowStyle.FontBold = TriState.True
             Else
                 e.Row.RowStyle = Me.GridLineaAlbaran.FormatStyles("Contabilizado")

@@ -201,6 +201,15 @@
         CollectionAssert.AreEqual({IDAlbaran}, (From r As DataRow In filas.Rows Select CInt(r("NumericLink"))).ToList())
     End Sub
 
+    ' A line that is not invoiced takes the quantity typed in the note's grid (issue 80).
+    <Test()> Public Sub LaCantidadDeUnaLineaSinFacturarSeEscribeEnLaRejilla()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
+        Dim grid As Grid = Lineas(form)
+        Pantallas.SinMensajes(Sub() Pantallas.Escribir(grid, Pantallas.Fila(grid, "IDLineaAlbaran", "990023"), "QServida", "12"))
+        Assert.AreEqual(12, CDbl(grid.GetValue("QServida")), 0.0001)
+    End Sub
+
     ''' <summary>
     ''' With the permanent inventory (parameter INVPERMAN) a line is posted and unposted from the note's
     ''' grid: "Contabilizar Linea Albarán" on AV073-1's line (3 chairs costing 20, not invoiced, its stock
