@@ -119,7 +119,7 @@ Partial Public Class MntoAlbaranVenta
         .Columns("Factor").DefaultValue = 1
         .Columns("QInterna").DefaultValue = 0
         ' Doble Unidad
-        If mblnStkDobleUnidad Then
+        If mblnStkDobleUnidad AndAlso .Columns.Contains("QInterna2") Then
           .Columns("QInterna2").DefaultValue = 0
         End If
         .Columns("Precio").DefaultValue = 0
@@ -312,7 +312,7 @@ Partial Public Class MntoAlbaranVenta
         ' When opened from another screen with an albaran id, the form jumps straight to that
         ' record.
         If Length(htParams("IdAlbaran")) > 0 Then
-          Me.GotoRecord(DataProviderActions.Seek, New FilterItem("IDAlbaran", FilterOperator.Equal, htParams("IDAlbaran")), Me.CurrentData)
+          Me.GotoRecord(DataProviderActions.Seek, New FilterItem("IDAlbaran", FilterOperator.Equal, htParams("IdAlbaran")), Me.CurrentData)
         End If
       End If
     End Sub
@@ -337,7 +337,7 @@ Partial Public Class MntoAlbaranVenta
     Private Sub AccionPrecioOptimo()
       ' Only a saved delivery note with an IDAlbaran can be recalculated. The date dialog starts
       ' on the note's own date.
-      If Length(CurrentRow.Item("IDAlbaran")) > 0 Then
+      If Not CurrentRow Is Nothing AndAlso Length(CurrentRow.Item("IDAlbaran")) > 0 Then
         Dim frm As New CommonClasses.frmFechaCalcPrecioOptimo
         frm.Fecha = CDate(CurrentRow.Item("FechaAlbaran"))
         If frm.ShowDialog() = DialogResult.OK Then
