@@ -194,9 +194,9 @@ Partial Public Class MntoAlbaranVenta
 
                                'Agrupar albaranes con el mismo Cliente, formaEnvio y NotaTransportista (Para componer el MAWB, la fecha transp, el nº de bultos y el peso)
                                Dim dtrAlbNota As DataRow
-                               ' dtAuxNota is the same DataTable as dtNota, so grouped rows are
-                               ' appended to the view's own result.
-                               Dim dtAuxNota As DataTable = dtNota
+                               ' dtAuxNota starts as an empty copy of dtNota's columns, and the
+                               ' grouped rows are built there.
+                               Dim dtAuxNota As DataTable = dtNota.Clone()
                                Dim CampoSuma As DataColumn
                                Dim drNota As DataRow
                                Dim blnYaEstavaEnLaTabla As Boolean
@@ -214,14 +214,15 @@ Partial Public Class MntoAlbaranVenta
                                        ' IDFormaEnvio are quoted as text.
                                        Dim drsAuxFiltro() As DataRow = dtAuxNota.Select("IDCliente='" & dtrAlbNota("IDCliente") & "' AND IDFormaEnvio='" & dtrAlbNota("IDFormaEnvio") & "' AND NotaTransportista=" & dtrAlbNota("NotaTransportista"))
 
-                                       ' Every write below goes to the last row of the table,
-                                       ' Rows.Count - 1.
+                                       ' Every write below goes to drNota, the row of the
+                                       ' group.
                                        If drsAuxFiltro.Length = 0 Then
                                            blnYaEstavaEnLaTabla = False
                                            drNota = dtAuxNota.NewRow
                                            dtAuxNota.Rows.Add(drNota)
                                        Else
                                            blnYaEstavaEnLaTabla = True
+                                           drNota = drsAuxFiltro(0)
                                        End If
 
                                        ' Box and weight totals accumulate across the grouped
@@ -230,13 +231,13 @@ Partial Public Class MntoAlbaranVenta
                                        For Each CampoSuma In dtNota.Columns
                                            If CampoSuma.ColumnName = "totcajas" OrElse CampoSuma.ColumnName = "PesoBrutoTotal" Then
                                                If blnYaEstavaEnLaTabla Then
-                                                   dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)(CampoSuma.ColumnName) += dtrAlbNota(CampoSuma.ColumnName)
+                                                   drNota(CampoSuma.ColumnName) += dtrAlbNota(CampoSuma.ColumnName)
                                                Else
-                                                   dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)(CampoSuma.ColumnName) = dtrAlbNota(CampoSuma.ColumnName)
+                                                   drNota(CampoSuma.ColumnName) = dtrAlbNota(CampoSuma.ColumnName)
                                                End If
                                            Else
-                                               If CampoSuma.ColumnName <> "IDAlbaranDesde" OrElse CampoSuma.ColumnName <> "IDAlbaranHasta" OrElse CampoSuma.ColumnName <> "FechaDesde" OrElse CampoSuma.ColumnName <> "FechaHasta" Then
-                                                   dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)(CampoSuma.ColumnName) = dtrAlbNota(CampoSuma.ColumnName)
+                                               If CampoSuma.ColumnName <> "IDAlbaranDesde" AndAlso CampoSuma.ColumnName <> "IDAlbaranHasta" AndAlso CampoSuma.ColumnName <> "FechaDesde" AndAlso CampoSuma.ColumnName <> "FechaHasta" Then
+                                                   drNota(CampoSuma.ColumnName) = dtrAlbNota(CampoSuma.ColumnName)
                                                End If
                                            End If
                                        Next
@@ -245,16 +246,18 @@ Partial Public Class MntoAlbaranVenta
                                        ' widened. For example, notes 105 and then 102 leave
                                        ' IDAlbaranDesde 102 and IDAlbaranHasta 105, and the dates
                                        ' are widened the same way from FechaAlbaran.
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1).IsNull("IDAlbaranDesde") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("IDAlbaranDesde") = dtrAlbNota("IDAlbaran")
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1).IsNull("IDAlbaranHasta") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("IDAlbaranHasta") = dtrAlbNota("IDAlbaran")
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1).IsNull("FechaDesde") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("FechaDesde") = dtrAlbNota("FechaAlbaran")
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1).IsNull("FechaHasta") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("FechaHasta") = dtrAlbNota("FechaAlbaran")
+                                       If drNota.IsNull("IDAlbaranDesde") Then drNota("IDAlbaranDesde") = dtrAlbNota("IDAlbaran")
+                                       If drNota.IsNull("IDAlbaranHasta") Then drNota("IDAlbaranHasta") = dtrAlbNota("IDAlbaran")
+                                       If drNota.IsNull("FechaDesde") Then drNota("FechaDesde") = dtrAlbNota("FechaAlbaran")
+                                       If drNota.IsNull("FechaHasta") Then drNota("FechaHasta") = dtrAlbNota("FechaAlbaran")
 
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("IDAlbaranDesde") > dtrAlbNota("IDAlbaran") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("IDAlbaranDesde") = dtrAlbNota("IDAlbaran")
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("IDAlbaranHasta") < dtrAlbNota("IDAlbaran") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("IDAlbaranHasta") = dtrAlbNota("IDAlbaran")
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("FechaDesde") > dtrAlbNota("FechaAlbaran") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("FechaDesde") = dtrAlbNota("FechaAlbaran")
-                                       If dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("FechaHasta") < dtrAlbNota("FechaAlbaran") Then dtAuxNota.Rows(dtAuxNota.Rows.Count - 1)("FechaHasta") = dtrAlbNota("FechaAlbaran")
+                                       If drNota("IDAlbaranDesde") > dtrAlbNota("IDAlbaran") Then drNota("IDAlbaranDesde") = dtrAlbNota("IDAlbaran")
+                                       If drNota("IDAlbaranHasta") < dtrAlbNota("IDAlbaran") Then drNota("IDAlbaranHasta") = dtrAlbNota("IDAlbaran")
+                                       If drNota("FechaDesde") > dtrAlbNota("FechaAlbaran") Then drNota("FechaDesde") = dtrAlbNota("FechaAlbaran")
+                                       If drNota("FechaHasta") < dtrAlbNota("FechaAlbaran") Then drNota("FechaHasta") = dtrAlbNota("FechaAlbaran")
 
+                                   Else
+                                       dtAuxNota.ImportRow(dtrAlbNota)
                                    End If
                                Next
 

@@ -201,6 +201,30 @@
         CollectionAssert.AreEqual({IDAlbaran}, (From r As DataRow In filas.Rows Select CInt(r("NumericLink"))).ToList())
     End Sub
 
+    ' The carrier's note printed with the note counts the note's boxes once (issue 80).
+    <Test()> Public Sub ImprimirDocumentacionConLaNotaDelTransportistaCuentaSusBultosUnaVez()
+        Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO', NotaTransportista = '4601', NBultos = 3 WHERE IDAlbaran = 990021")
+        Try
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
+            Pantallas.Accion(form, "Imprimir Documentación",
+                Function(f As Form, texto As String)
+                    If TypeOf f Is Cyrinex.Expertis.Application.ERP.AlbaranVenta.frmImprimir Then
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(f, "optDoc2").Checked = True
+                        Pantallas.Control(Of System.Windows.Forms.Button)(f, "cmdOk").PerformClick()
+                    End If
+                    Return DialogResult.OK
+                End Function)
+            Dim nota As Report = (From v As Form In ShellSession.Shell.MdiChildren Where v.GetType().FullName = "Cyrinex.Expertis.Engine.UI.ReportViewer"
+                                  Select Pantallas.Campo(Of Report)(Pantallas.Campo(Of Object)(v, "mReportManager"), "mReport")).Last(Function(r) r.Alias = "NOTATRANS")
+            Dim filas As DataTable = DirectCast(nota.DataSource, DataSet).Tables(0)
+            Assert.AreEqual(1, filas.Rows.Count)
+            Assert.AreEqual(3, CDbl(filas.Rows(0)("totcajas")), 0.0001)
+        Finally
+            Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = NULL, NotaTransportista = NULL, NBultos = NULL WHERE IDAlbaran = 990021")
+        End Try
+    End Sub
+
     ' A line that is not invoiced takes the quantity typed in the note's grid (issue 80).
     <Test()> Public Sub LaCantidadDeUnaLineaSinFacturarSeEscribeEnLaRejilla()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
