@@ -250,8 +250,8 @@ Partial Public Class MntoAlbaranVenta
     Private Sub ValoresPorDefecto()
         With Me.GridLineaAlbaran
             If Not .DataSource Is Nothing Then
-                Dim dtm As DataTable = Me.GridLineaAlbaran.DataSource.Clone
-                If dtm.Rows.Count > 0 Then
+                Dim dtm As DataTable = Me.GridLineaAlbaran.DataSource
+                If dtm.Rows.Count > 0 AndAlso dtm.Rows(0).RowState <> DataRowState.Deleted Then
                     .Columns("IDTrabajo").DefaultValue = dtm.Rows(0)("IDTrabajo")
                     .Columns("IDObra").DefaultValue = dtm.Rows(0)("IDObra")
                     .Columns("Codtrabajo").DefaultValue = dtm.Rows(0)("CodTrabajo")
@@ -304,7 +304,7 @@ Partial Public Class MntoAlbaranVenta
             'si hay lineas
             If Not DtTmp Is Nothing AndAlso DtTmp.Rows.Count > 0 Then
                 Dim LineaAlbaranVenta As New Cyrinex.Expertis.Business.Negocio.AlbaranVentaLinea
-                Dim DtLineas As DataTable = LineaAlbaranVenta.SelOnPrimaryKey(IntIDAlbaran)
+                Dim DtLineas As DataTable = LineaAlbaranVenta.Filter(New NumberFilterItem("IDAlbaran", FilterOperator.Equal, IntIDAlbaran))
 
                 If Not DtLineas Is Nothing AndAlso DtLineas.Rows.Count > 0 Then
                     Me.Cursor = Cursors.WaitCursor
