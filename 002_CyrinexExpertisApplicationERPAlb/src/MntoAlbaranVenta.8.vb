@@ -67,6 +67,7 @@ Partial Public Class MntoAlbaranVenta
                     msg = New DetalleActualizacionStock
                     msg.DataSource = arrSDUS
                     msg.ShowDialog()
+                    msg.Dispose()
                     Me.Requery.InvokeOnClick()
                   End If
                 End If
@@ -302,12 +303,12 @@ Partial Public Class MntoAlbaranVenta
 
       If Not mDtGridLineas Is Nothing AndAlso mDtGridLineas.Rows.Count > 0 Then
         For Each dr In dtGridNew.Select
-          ' Rows of this article that are Added or Modified are removed, including the original
-          ' line, so only the split lines from dtGridNew remain.
+          ' Only the original line among the Added or Modified rows of this article is removed,
+          ' so the split lines from dtGridNew take its place.
           Dim dvr() As DataRow = mDtGridLineas.Select("IDArticulo = '" & dr("IDArticulo") & "'", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
           If dvr.Length > 0 Then
             For Each d As DataRow In dvr
-              d.Delete()
+              If d Is dataRowCurrent.Row Then d.Delete()
             Next
           End If
         Next
