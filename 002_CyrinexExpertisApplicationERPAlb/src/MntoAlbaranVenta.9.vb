@@ -306,7 +306,7 @@ Partial Public Class MntoAlbaranVenta : Inherits SimpleMnto
             End If
 
             If Length(AdvTipoAlbaran.Value) > 0 AndAlso AdvTipoAlbaran.Value = MUdtTipoAlbaran.Servicio Then
-                e.Cancel = Proveedor()
+                If Proveedor() Then e.Cancel = True
                 CurrentRow("estado") = enumavcEstadoFactura.Servicio
             End If
 
@@ -423,9 +423,10 @@ Partial Public Class MntoAlbaranVenta : Inherits SimpleMnto
             CallContext.FreeNamedDataSlot(GetType(AlbaranLogProcess).Name)
             ' The dialog opens only when the save actually produced stock update rows.
             If Not LogProcess Is Nothing AndAlso Not LogProcess.StockUpdateData Is Nothing AndAlso LogProcess.StockUpdateData.Length > 0 Then
-                Dim da As New DetalleActualizacionStock
-                da.DataSource = LogProcess.StockUpdateData
-                da.ShowDialog()
+                Using da As New DetalleActualizacionStock
+                    da.DataSource = LogProcess.StockUpdateData
+                    da.ShowDialog()
+                End Using
             End If
         End If
 
