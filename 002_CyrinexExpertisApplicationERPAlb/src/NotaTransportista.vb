@@ -309,14 +309,17 @@ Public Class NotaTransportista
                             ' Rows are grouped on customer, address, carrier and note number;
                             ' every source row with the same four values merges into one report
                             ' line.
-                            Filtro = "IDCliente='" & Dr("IDCliente") & "' AND IDDireccion=" & Dr("IDDireccion") & " AND IDFormaEnvio='" & Dr("IDFormaEnvio") & "' AND NotaTransportista='" & Dr("NotaTransportista") & "'"
+                            Filtro = "IDCliente='" & Dr("IDCliente") & "' AND " & IIf(Dr.IsNull("IDDireccion"), "IDDireccion IS NULL", "IDDireccion=" & Dr("IDDireccion")) & " AND IDFormaEnvio='" & Dr("IDFormaEnvio") & "' AND NotaTransportista='" & Dr("NotaTransportista") & "'"
                             Dim DrAgrupar() As DataRow = DtAgrupado.Select(Filtro)
+                            Dim DrGrupo As DataRow
                             If DrAgrupar.Length = 0 Then
                                 blnExisteAgrupacion = False
                                 Dim DrNewRow As DataRow = DtAgrupado.NewRow
                                 DtAgrupado.Rows.Add(DrNewRow)
+                                DrGrupo = DrNewRow
                             Else
                                 blnExisteAgrupacion = True
+                                DrGrupo = DrAgrupar(0)
                             End If
 
                             For Each Col As DataColumn In Dt.Columns
@@ -324,31 +327,31 @@ Public Class NotaTransportista
                                 ' as 0; albaranes with 3 and 5 boxes give one line with 8.
                                 If Col.ColumnName = "totcajas" OrElse Col.ColumnName = "PesoBrutoTotal" Then
                                     If blnExisteAgrupacion Then
-                                        DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item(Col.ColumnName) += Nz(Dr(Col.ColumnName), 0)
+                                        DrGrupo.Item(Col.ColumnName) += Nz(Dr(Col.ColumnName), 0)
                                     Else
-                                        DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item(Col.ColumnName) = Nz(Dr(Col.ColumnName), 0)
+                                        DrGrupo.Item(Col.ColumnName) = Nz(Dr(Col.ColumnName), 0)
                                     End If
                                 ElseIf Not Col.ColumnName = "IDAlbaranDesde" And _
                                     Not Col.ColumnName = "IDAlbaranHasta" And _
                                     Not Col.ColumnName = "FechaDesde" And _
                                     Not Col.ColumnName = "FechaHasta" Then
-                                    DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item(Col.ColumnName) = Dr(Col.ColumnName)
+                                    DrGrupo.Item(Col.ColumnName) = Dr(Col.ColumnName)
                                 End If
                             Next
 
                             'AJUSTES DE ALBARANES CON IDALBARANDESDE/HASTA Y FECHAS
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).IsNull("IDAlbaranDesde") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("IDAlbaranDesde") = Dr("IDAlbaran")
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).IsNull("IDAlbaranHasta") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("IDAlbaranHasta") = Dr("IDAlbaran")
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).IsNull("FechaDesde") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("FechaDesde") = Dr("FechaAlbaran")
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).IsNull("FechaHasta") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("FechaHasta") = Dr("FechaAlbaran")
+                            If DrGrupo.IsNull("IDAlbaranDesde") Then DrGrupo.Item("IDAlbaranDesde") = Dr("IDAlbaran")
+                            If DrGrupo.IsNull("IDAlbaranHasta") Then DrGrupo.Item("IDAlbaranHasta") = Dr("IDAlbaran")
+                            If DrGrupo.IsNull("FechaDesde") Then DrGrupo.Item("FechaDesde") = Dr("FechaAlbaran")
+                            If DrGrupo.IsNull("FechaHasta") Then DrGrupo.Item("FechaHasta") = Dr("FechaAlbaran")
 
                             ' Desde keeps the lowest and Hasta the highest IDAlbaran and
                             ' FechaAlbaran seen for the group; albaranes dated day 3 and day 1
                             ' give FechaDesde day 1 and FechaHasta day 3.
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("IDAlbaranDesde") > Dr("IDAlbaran") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("IDAlbaranDesde") = Dr("IDAlbaran")
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("IDAlbaranHasta") < Dr("IDAlbaran") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("IDAlbaranHasta") = Dr("IDAlbaran")
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("FechaDesde") > Dr("FechaAlbaran") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("FechaDesde") = Dr("FechaAlbaran")
-                            If DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("FechaHasta") < Dr("FechaAlbaran") Then DtAgrupado.Rows(DtAgrupado.Rows.Count - 1).Item("FechaHasta") = Dr("FechaAlbaran")
+                            If DrGrupo.Item("IDAlbaranDesde") > Dr("IDAlbaran") Then DrGrupo.Item("IDAlbaranDesde") = Dr("IDAlbaran")
+                            If DrGrupo.Item("IDAlbaranHasta") < Dr("IDAlbaran") Then DrGrupo.Item("IDAlbaranHasta") = Dr("IDAlbaran")
+                            If DrGrupo.Item("FechaDesde") > Dr("FechaAlbaran") Then DrGrupo.Item("FechaDesde") = Dr("FechaAlbaran")
+                            If DrGrupo.Item("FechaHasta") < Dr("FechaAlbaran") Then DrGrupo.Item("FechaHasta") = Dr("FechaAlbaran")
 
                         Next
 
@@ -383,6 +386,10 @@ Public Class NotaTransportista
 
     Private Sub AccionGenerarDAA()
         Dim DtSelected As DataTable = CheckedRecords
+        If DtSelected Is Nothing OrElse DtSelected.Rows.Count = 0 Then
+            ExpertisApp.GenerateMessage("No se han seleccionado líneas.")
+            Exit Sub
+        End If
         If ValidarSeleccion(DtSelected) Then
             Dim frmDaa As New frmSelectDaa
             ' Customer and delivery address come from the first selected row only. An IDDireccion

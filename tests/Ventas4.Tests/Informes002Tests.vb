@@ -88,6 +88,26 @@
         End Try
     End Sub
 
+    ''' <summary>"Imprimir Nota" of two notes of one carrier's note delivered without an address: one line, their boxes summed (issue 80).</summary>
+    <Test()> Public Sub ImprimirNotaAgrupaLosAlbaranesSinDireccion()
+        Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO', NotaTransportista = 'NT80', NBultos = IDAlbaran - 990018 WHERE IDAlbaran IN (990021, 990022)")
+        Try
+            Dim form As CIMnto = DirectCast(Ayudas.Abrir("NOTATRANSP"), CIMnto)
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaNota").Value = Nothing
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEmpresaDAA").Value = Nothing
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEntregados").Value = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbTieneDAA").Value
+            Ayudas.SinMensajes(Sub() form.Execute())
+            Ayudas.Marcar(form, "IDAlbaran", "990021")
+            Ayudas.Marcar(form, "IDAlbaran", "990022")
+            Assert.IsEmpty(Ayudas.Accion(form, "Imprimir Nota", Function(t) DialogResult.OK))
+            Dim nota As DataTable = Ayudas.Informe()
+            Assert.AreEqual(1, nota.Rows.Count)
+            Assert.AreEqual(7.0, CDbl(nota.Rows(0)("totcajas")))
+        Finally
+            Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = NULL, NotaTransportista = NULL, NBultos = NULL WHERE IDAlbaran IN (990021, 990022)")
+        End Try
+    End Sub
+
     ''' <summary>The credited deliveries listed, the commissions and the letter (from its dialog's date) select their two credit notes' invoices.</summary>
     <Test()> Public Sub GastosDistribucionImprimeLaCartaYLasComisionesDeSusFacturas()
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIGASTDIST"), CIMnto)
