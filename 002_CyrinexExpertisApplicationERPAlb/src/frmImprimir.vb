@@ -447,9 +447,9 @@ Public Class frmImprimir
         ' Generar packing list
         If Not Me.HayPacking Then
             If Not MDtGrid Is Nothing Then
-                ' Clone copies only the columns, so DatosPacking receives an empty table with the
-                ' grid's structure.
-                Dim dtPacking As DataTable = MDtGrid.Clone()
+                ' Copy takes the columns and the rows, so DatosPacking receives the grid's delivery
+                ' lines.
+                Dim dtPacking As DataTable = MDtGrid.Copy()
 
                 dtPacking = FuncionesEtiqueta.DatosPacking(MStrIDCliente, dtPacking)
                 Dim dtGruped As DataTable = FuncionesEtiqueta.GenerarPacking(dtPacking, FuncionesEtiqueta.PackingOrdenGeneracionEnum.PacIDArticulo)
