@@ -247,10 +247,10 @@ Partial Public Class frmPackingList
                     Dim datosGuardar As DataGuardarPackingList
                     datosGuardar = New DataGuardarPackingList(MIntIDAlbaran, data, dataLins)
                     ExpertisApp.ExecuteTask(Of DataGuardarPackingList)(AddressOf GuardarPackingList, datosGuardar)
+                    Me.MBlnDataChanged = False
                     Return True
                 End If
             End If
-            Me.MBlnDataChanged = False
         End If
     End Function
 
