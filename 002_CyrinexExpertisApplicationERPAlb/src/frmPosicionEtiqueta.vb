@@ -108,17 +108,17 @@ Public Class frmPosicionEtiqueta
             screenw = frmwidth - System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width
             screenh = frmheight - System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height
             ' Any excess over the working area is spread evenly over the columns or rows. The loop
-            ' condition checks only the width again.
+            ' condition checks both the width and the height again.
             If screenw > 0 Then
-                IntWidth = IntWidth - CInt(screenw / NumCol)
+                IntWidth = IntWidth - (screenw + NumCol - 1) \ NumCol
                 cmdwidth = IntWidth - MARGEN
             End If
             If screenh > 0 Then
-                IntHeight = IntHeight - CInt(screenh / NumFila)
+                IntHeight = IntHeight - (screenh + NumFila - 1) \ NumFila
                 cmdheight = IntHeight - MARGEN
             End If
 
-        Loop While (screenw > 0)
+        Loop While (screenw > 0 Or screenh > 0)
 
     End Sub
 
