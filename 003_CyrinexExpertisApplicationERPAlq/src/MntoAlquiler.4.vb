@@ -428,6 +428,7 @@ Partial Class MntoAlquiler
         ' ShowDialog is modal, so the requery below runs only after the incidents dialog is
         ' closed.
         frmIncidenciasAlquiler.ShowDialog()
+        frmIncidenciasAlquiler.Dispose()
 
         ' refrescar la pestaña
         Me.Requery.InvokeOnClick()
