@@ -28,12 +28,12 @@ Partial Public Class MntoAlquiler
                     If CBool(.Value("Facturable")) Then
 
                         ' The grid may be bound to a DataView or directly to a DataTable.
-                        ' Either way the row is read from the underlying table by the grid row
-                        ' index.
+                        ' Either way the row is taken from the data row bound to the current
+                        ' grid row.
                         If TypeOf .DataSource Is DataView Then
-                            row = CType(.DataSource, DataView).Table.Rows(.Row)
+                            row = CType(.GetRow().DataRow, DataRowView).Row
                         Else
-                            row = CType(.DataSource, DataTable).Rows(.Row)
+                            row = CType(.GetRow().DataRow, DataRowView).Row
                         End If
                         With New FrmGeneraVencimientos
                             ' Passes both the material row and the form's current record, so
@@ -317,7 +317,7 @@ Partial Public Class MntoAlquiler
     ''' </summary>
     Private Sub GridMaterial_ColumnButtonClick(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles GridMaterial.ColumnButtonClick
         Select Case e.Column.Key
-            Case "SeguimientoTarifa", "DescMaterial", "DescArticulo"
+            Case "SeguimientoTarifa", "Seguimiento", "DescMaterial", "DescArticulo"
                 With New FormularioTexto
                     .Texto = Me.GridMaterial.Value(e.Column.Key) & String.Empty
                     .SoloLectura = True
