@@ -68,6 +68,7 @@ Partial Public Class MntoAlquiler
                             ' String.Empty makes a null cell compare as empty text.
                             If .Value(miColumna.Key) & String.Empty <> Frm.Texto & String.Empty Then _
                                 .SetValue(miColumna.Key, Frm.Texto)
+                            Frm.Dispose()
                         ElseIf strN = "AltaActividad" Then
                         End If
                     End If
@@ -99,6 +100,7 @@ Partial Public Class MntoAlquiler
                             Frm.ShowDialog()
                             If .Value("Texto") & String.Empty <> Frm.Texto & String.Empty Then _
                                 .SetValue("Texto", Frm.Texto)
+                            Frm.Dispose()
                         End If
                     End If
                 End If
