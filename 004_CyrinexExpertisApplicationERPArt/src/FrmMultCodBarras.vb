@@ -73,6 +73,10 @@ Public Class FrmMultCodBarras
                 ExpertisApp.GenerateMessage("El Código de barras: |, ya se añadió al artículo: |.", _
                     MessageBoxButtons.OK, MessageBoxIcon.Information, _
                     Me.TxtCodBarras.Text, dtb.Rows(0)("IDArticulo"))
+            ElseIf GridContainsCodBarras(Me.TxtCodBarras.Text) Then
+                ExpertisApp.GenerateMessage("El Código de barras: |, ya se añadió al artículo: |.", _
+                    MessageBoxButtons.OK, MessageBoxIcon.Information, _
+                    Me.TxtCodBarras.Text, MIDArticulo)
             Else
                 Dim dtb2 As DataTable = CType(Me.GrdCodBarras.DataSource, DataTable)
                 Dim row As DataRow = dtb2.NewRow
@@ -86,6 +90,17 @@ Public Class FrmMultCodBarras
             End If
         End If
     End Sub
+
+    Private Function GridContainsCodBarras(ByVal codbarras As String) As Boolean
+        Dim dtb2 As DataTable = CType(Me.GrdCodBarras.DataSource, DataTable)
+        For Each r As DataRow In dtb2.Rows
+            If (r.RowState <> DataRowState.Deleted) AndAlso (Not r.IsNull("CodigoBarras")) _
+                AndAlso (CStr(r("CodigoBarras")) = codbarras) Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 
 #End Region
 
@@ -116,6 +131,11 @@ Public Class FrmMultCodBarras
                 MessageBoxButtons.OK, MessageBoxIcon.Information, _
                 codbarras, dtb.Rows(0)("IDArticulo"))
             ' Cancelling keeps the cell's previous value.
+            e.Cancel = True
+        ElseIf GridContainsCodBarras(codbarras) Then
+            ExpertisApp.GenerateMessage("El Código de barras: |, ya se añadió al artículo: |.", _
+                MessageBoxButtons.OK, MessageBoxIcon.Information, _
+                codbarras, MIDArticulo)
             e.Cancel = True
         End If
     End Sub

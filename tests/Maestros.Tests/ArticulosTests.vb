@@ -395,6 +395,28 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnCodigoDeBarrasLeidoDosVecesSeAnadeUnaVez()
+        Dim form As New Cyrinex.Expertis.Application.ERP.Articulos.FrmMultCodBarras
+        Try
+            form.IDArticulo = "A4-PATA"
+            form.Show()
+            Application.DoEvents()
+            Dim texto As Cyrinex.Expertis.Engine.UI.TextBox = DirectCast(Control(form, "TxtCodBarras"), Cyrinex.Expertis.Engine.UI.TextBox)
+            Dim anadir As System.Windows.Forms.Button = DirectCast(Control(form, "BtnAddCodBarras"), System.Windows.Forms.Button)
+            For i As Integer = 1 To 2
+                texto.Text = "8400000000033"
+                anadir.PerformClick()
+            Next
+            StringAssert.Contains("ya se añadió al artículo: A4-PATA", String.Join(" ", Mensajes.Textos))
+            DirectCast(Control(form, "BtnAceptar"), System.Windows.Forms.Button).PerformClick()
+            Assert.AreEqual(1, New ArticuloCodigoBarras().SelOnPrimaryKey("A4-PATA", "8400000000033").Rows.Count)
+        Finally
+            form.Close()
+            form.Dispose()
+            Borrar(New ArticuloCodigoBarras(), "A4-PATA", "8400000000033")
+        End Try
+    End Sub
+
     <Test()> Public Sub UnEstadoQueTienenArticulosNoSeBorra()
         Dim estado As New ArticuloEstado
         Dim ex As Exception = Assert.Catch(Sub() estado.Delete(estado.SelOnPrimaryKey("ACT")))
