@@ -191,16 +191,16 @@ Public Class FrmOperacionExterna
             mstrEjercicio = ExpertisApp.ExecuteTask(Of Date, String)(AddressOf EjercicioContable.Predeterminado, CDate(Nothing))
         End If
 
-        ' The digit count is re-read from the year only when the caller passed a positive value.
-        ' With zero, MaxLength of the account box is left as it is.
-        If mintDigitosAuxiliar > 0 Then
+        ' The digit count is read from the year only when the caller did not pass one.
+        ' MaxLength of the account box is then set from the digit count.
+        If mintDigitosAuxiliar = 0 Then
             Dim BEjercicio As New EjercicioContable
             Dt = BEjercicio.SelOnPrimaryKey(mstrEjercicio)
             If Not IsNothing(Dt) AndAlso Dt.Rows.Count > 0 Then
                 mintDigitosAuxiliar = Dt.Rows(0)("DigitosAuxiliar")
             End If
-            Me.AdvCContable.MaxLength = Me.mintDigitosAuxiliar
         End If
+        If mintDigitosAuxiliar > 0 Then Me.AdvCContable.MaxLength = Me.mintDigitosAuxiliar
 
         ' The first supplier entered defaults to principal and later ones do not.
         ' GridRP_RecordAdded repeats this after each new row.
