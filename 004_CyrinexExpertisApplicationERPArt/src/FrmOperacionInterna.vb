@@ -203,6 +203,8 @@ Partial Public Class FrmOperacionInterna
             MStTasas.dblTasaMO = Nz(DtCentro.Rows(0).Item("TasaManoObraA"), 0)
          End If
       End If
+      ' Without a centre or centre row, the performance is also taken as 100.
+      If MDblRendimiento = 0 Then MDblRendimiento = 100
       TxtCentro.Text = MStrIDCentro & "   " & MStrDescCentro
 
       If Length(MStrIDArticulo) > 0 Then
@@ -356,6 +358,8 @@ Partial Public Class FrmOperacionInterna
       NtbTiempoCiclo.Enabled = blnTipo
       CmbUDTiempoCiclo.Enabled = blnTipo
       NtbSolapePor.Enabled = blnTipo
+      NtbLoteSolape.Enabled = blnTipo
+      NtbRendimiento.Enabled = blnTipo
       NtbLoteCiclo.Enabled = blnTipo
    End Sub
 
@@ -859,6 +863,7 @@ Partial Public Class FrmOperacionInterna
       dblRendimiento = dblLocalRendimiento
       dblCantidadTiempo100 = dblCantidadTiempo * 100 / dblRendimiento
       Dt.Rows(0).Item("Rendimiento") = dblRendimiento
+      NtbRendimiento.Value = dblRendimiento
       Dt.Rows(0).Item("cantidadtiempo100") = dblCantidadTiempo100
       NtbCantidadTiempo100.Value = dblCantidadTiempo100
    End Sub

@@ -39,6 +39,25 @@
         End Try
     End Sub
 
+        Try
+            form.NavigateToPrimaryKey(New Object() {"R004T"})
+            Dim grid As Grid = DirectCast(Control(form, "gridRutas"), Grid)
+            grid.Row = 0
+            grid.CurrentColumn = grid.RootTable.Columns("FrmParametro")
+            Application.DoEvents()
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim dgv As DataGridView = DirectCast(GetType(GridEX).GetField("dgv", flags).GetValue(grid), DataGridView)
+            Dim cabecera As Drawing.Rectangle = dgv.GetCellDisplayRectangle(dgv.CurrentCell.ColumnIndex, -1, False)
+            Cursor.Position = dgv.PointToScreen(New Drawing.Point(cabecera.X + cabecera.Width \ 2, cabecera.Y + cabecera.Height \ 2))
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", flags).Invoke(dgv, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.IsFalse(abierto)
+        Finally
+            Mensajes.Dialogos.Remove("frmRutaParametro")
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub CIActPrecioEstandarSubcProvPoneElPrecioTecleadoALaLineaMarcada()
         Dim form As CIMnto = DirectCast(ShellSession.OpenProgram("CIACTPRECIOSUBC"), CIMnto)
         Try
@@ -119,6 +138,43 @@
             Dim bo As New RutaParametro
             Dim dt As DataTable = bo.Filter(New StringFilterItem("IDParametro", "R004AVA"))
             If dt.Rows.Count > 0 Then bo.Delete(dt)
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnRendimientoCeroDeLaOperacionInternaTomaElDelCentro()
+        ' The internal operation's times as MntoTiposRuta opens them (modal) for the route type's
+        ' operation on R004C, a centre with no performance of its own (100): the performance typed
+        ' as 0, then the unit time.
+        Dim f As New Cyrinex.Expertis.Application.ERP.Articulos.FrmOperacionInterna
+        Dim rendimiento As Object = Nothing
+        Dim cantidad100 As Object = Nothing
+        Mensajes.Dialogos("FrmOperacionInterna") = Sub(d As Form)
+                                                       d.BeginInvoke(New MethodInvoker(Sub()
+                                                                                           Dim rend As NumericTextBox = DirectCast(Control(d, "NtbRendimiento"), NumericTextBox)
+                                                                                           Dim tiempo As NumericTextBox = DirectCast(Control(d, "NtbTiempoEjecUnit"), NumericTextBox)
+                                                                                           rend.Focus()
+                                                                                           rend.Value = 0
+                                                                                           tiempo.Focus()
+                                                                                           tiempo.Value = 0.5
+                                                                                           rend.Focus()
+                                                                                           Application.DoEvents()
+                                                                                           rendimiento = rend.Value
+                                                                                           cantidad100 = DirectCast(Control(d, "NtbCantidadTiempo100"), NumericTextBox).Value
+                                                                                           DirectCast(Control(d, "CmdCancel"), System.Windows.Forms.Button).PerformClick()
+                                                                                       End Sub))
+                                                   End Sub
+        Try
+            f.IDCentro = "R004C"
+            f.DescCentro = "Torneado"
+            f.IDRutaOp = 400401
+            f.MBlnActualizar = True
+            f.ShowDialog()
+            Assert.AreEqual(0, Mensajes.Textos.Count, String.Join(" | ", Mensajes.Textos))
+            Assert.AreEqual(100, CDbl(rendimiento))
+            Assert.AreEqual(2, CDbl(cantidad100), 0.0001)
+        Finally
+            Mensajes.Dialogos.Remove("FrmOperacionInterna")
+            f.Dispose()
         End Try
     End Sub
 
