@@ -8,8 +8,8 @@ Public Class MntoCaracteristica
     Inherits SimpleMnto
 
     ''' <summary>
-    ''' Set in Navigating and reset at the end of Requisitos, so only the next Requisitos pass
-    ''' leaves the formula text alone.
+    ''' Set in Navigating and Navigated and reset at the end of Requisitos, so only the next
+    ''' Requisitos pass leaves the formula text alone.
     ''' </summary>
     Private mblnNavigating As Boolean
 
@@ -41,6 +41,7 @@ Public Class MntoCaracteristica
     End Sub
 
     Private Sub MntoCaracteristica_Navigated(ByVal sender As Object, ByVal e As NavigatedEventArgs) Handles Me.Navigated
+        Me.mblnNavigating = True
         Requisitos()
         ' Called directly because CheckedChanged does not fire when the loaded value equals the
         ' previous one; this keeps the Variables command in step with the record.

@@ -87,6 +87,21 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnaCaracteristicaDeEntradaConservaSuFormulaAlMostrarse()
+        Poner(New Caracteristica(), New Object() {"A4COLOR"}, "IDFormula", "A4FORM")
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MCARACTERISTICA"), SimpleMnto)
+        Try
+            ' From a characteristic of formula type (017's seed) to one of entry type.
+            form.NavigateToPrimaryKey(New Object() {"C17ANCHO"})
+            form.NavigateToPrimaryKey(New Object() {"A4COLOR"})
+            Assert.AreEqual("A4FORM", DirectCast(Control(form, "AdvFormula"), AdvSearch).Text)
+            Assert.AreEqual(RecordsState.Saved, form.RecordsState)
+        Finally
+            ShellSession.CloseForms()
+            Poner(New Caracteristica(), New Object() {"A4COLOR"}, "IDFormula", DBNull.Value)
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoArticuloCodificacionMuestraElCodigoYGuardaUnoNuevo()
         Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MNTOCODART"), SimpleMnto)
         Try
