@@ -3,6 +3,8 @@ Option Compare Text
 Partial Public Class MntoCopiaRutaEstructura
     Inherits Engine.UI.SimpleMnto
 
+    Private mblnRutasOtroArticulo As Boolean
+
 #Region " Windows Form Designer generated code "
 
 #End Region
@@ -104,6 +106,7 @@ Partial Public Class MntoCopiaRutaEstructura
     Private Sub AccionesGridRutasAlta()
 
         Dim _dtvalues As DataTable = CType(Me.GridRutas.DataSource, DataTable)
+        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Exit Sub
 
         ' Clone copies the schema without rows. The document action then receives a one-row table
         ' holding just the selected route operation, with the same columns as the grid.
@@ -111,6 +114,7 @@ Partial Public Class MntoCopiaRutaEstructura
         Dim _idvalue As Integer = Me.GridRutas.GetValue("IDRutaOp")
         ' IDRutaOp is an Integer, so the filter text is numeric, e.g. "IDRutaOp = 15".
         Dim _droption() As DataRow = _dtvalues.Select("IDRutaOp = " & _idvalue)
+        If _droption.Length = 0 Then Exit Sub
         _dtClon.Rows.Add(_droption(0).ItemArray)
 
         Dim oObject As New ERP.GlobalActions.ClsAltaDocumentosGD
@@ -121,10 +125,12 @@ Partial Public Class MntoCopiaRutaEstructura
     Private Sub AccionesGridRutasRelacionados()
 
         Dim _dtvalues As DataTable = CType(Me.GridRutas.DataSource, DataTable)
+        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Exit Sub
 
         Dim _dtClon As DataTable = _dtvalues.Clone
         Dim _idvalue As Integer = Me.GridRutas.GetValue("IDRutaOp")
         Dim _droption() As DataRow = _dtvalues.Select("IDRutaOp = " & _idvalue)
+        If _droption.Length = 0 Then Exit Sub
         _dtClon.Rows.Add(_droption(0).ItemArray)
 
         Dim oObject As New ERP.GlobalActions.clsDocusRelacionadosGD
@@ -135,10 +141,12 @@ Partial Public Class MntoCopiaRutaEstructura
     Private Sub AccionesGridRutasVincular()
 
         Dim _dtvalues As DataTable = CType(Me.GridRutas.DataSource, DataTable)
+        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Exit Sub
 
         Dim _dtClon As DataTable = _dtvalues.Clone
         Dim _idvalue As Integer = Me.GridRutas.GetValue("IDRutaOp")
         Dim _droption() As DataRow = _dtvalues.Select("IDRutaOp = " & _idvalue)
+        If _droption.Length = 0 Then Exit Sub
         _dtClon.Rows.Add(_droption(0).ItemArray)
 
         Dim oObject As New ERP.GlobalActions.clsVinculaDocumentoGD
@@ -457,6 +465,12 @@ Partial Public Class MntoCopiaRutaEstructura
                 Me.GridRutas.DataSource = Nothing
                 ' New route rows would take the selected node's internal unit as production unit.
                 Me.GridRutas.Columns("IDUDProduccion").DefaultValue = strIDUDInterna
+                mblnRutasOtroArticulo = True
+            ElseIf mblnRutasOtroArticulo Then
+                mblnRutasOtroArticulo = False
+                Me.GridRutas.DataSource = Nothing
+                Me.RutasArticuloPrincipal()
+                Me.GridRutas.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
             End If
         End If
 
