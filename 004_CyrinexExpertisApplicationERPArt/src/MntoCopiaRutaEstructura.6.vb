@@ -69,7 +69,7 @@ Partial Public Class MntoCopiaRutaEstructura
                         ' OK, copies nothing.
                         If ExpertisApp.GenerateMessage("El IDRuta | ya existe, ¿quieres continuar de todos modos?", MessageBoxButtons.YesNo, MessageBoxIcon.Information, drArtRuta.Rows(0)("IDRuta")) = DialogResult.Yes Then
                             Dim frm As New frmAddRuta
-                            Dim drAnswer As DialogResult = frm.AbrirAddRuta(Me.txtIDArticulo.Text)
+                            Dim drAnswer As DialogResult = frm.AbrirAddRuta(newArtPadre)
 
                             If drAnswer = DialogResult.OK Then
                                 Dim idNewRuta As String = frm.IDRuta

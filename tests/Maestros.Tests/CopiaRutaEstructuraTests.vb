@@ -84,6 +84,48 @@
         End Try
     End Sub
 
+    <Test()> Public Sub CopiarUnaRutaQueElComponenteYaTieneCreaLaNuevaRutaEnElComponente()
+        Dim rutas As New ArticuloRuta
+        Dim dt As DataTable = rutas.AddNew()
+        For Each r As String() In New String()() {New String() {"C4-MESA", "Ruta de la mesa"}, New String() {"C4-PATA", "Ruta de la pata"}}
+            Dim dr As DataRow = dt.NewRow()
+            dr("IDArticulo") = r(0) : dr("IDRuta") = "01" : dr("DescRuta") = r(1) : dr("Principal") = True
+            dt.Rows.Add(dr)
+        Next
+        rutas.Update(dt)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"C4-MESA"})
+            Dim estructuras As TreeView = Pantallas.Control(Of TreeView)(form, "tvwEstructuras")
+            estructuras.SelectedNode = estructuras.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text.StartsWith("C4-PATA"))
+            Application.DoEvents()
+            Pestaña("CopiarRutas")
+            Pantallas.Control(Of AdvSearch)(form, "AdvArticuloOrigenRuta").Value = "C4-MESA"
+            Dim origen As TreeNode = Pantallas.Control(Of TreeView)(form, "tvwCopiarRuta").Nodes(0)
+            Dim destino As TreeView = Pantallas.Control(Of TreeView)(form, "tvwRutas")
+            StringAssert.StartsWith("01 -> Ruta de la pata", destino.Nodes(0).Text)
+            Dim punto As Drawing.Point = destino.PointToScreen(New Drawing.Point(destino.Nodes(0).Bounds.X + 2, destino.Nodes(0).Bounds.Y + 2))
+            Mensajes.Respuesta = DialogResult.Yes
+            Mensajes.Dialogos("frmAddRuta") = Sub(d As Form)
+                                                  Dialogos.Escribir(d, "txtIDRuta", "02")
+                                                  Dialogos.Escribir(d, "txtDescRuta", "Ruta copiada")
+                                                  d.BeginInvoke(New MethodInvoker(AddressOf Pantallas.Control(Of System.Windows.Forms.Button)(d, "CmbAceptar").PerformClick))
+                                              End Sub
+            Dim args As New DragEventArgs(New DataObject(origen.Tag), 0, punto.X, punto.Y, DragDropEffects.All, DragDropEffects.Copy)
+            GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(destino, New Object() {args})
+            Application.DoEvents()
+
+            StringAssert.Contains("ya existe", Mensajes.Textos(0))
+            Assert.AreEqual("Ruta copiada", rutas.SelOnPrimaryKey("C4-PATA", "02").Rows(0)("DescRuta"))
+            Assert.AreEqual(0, rutas.SelOnPrimaryKey("C4-MESA", "02").Rows.Count)
+        Finally
+            Mensajes.Dialogos.Clear()
+            For Each id As String In New String() {"C4-MESA", "C4-PATA"}
+                Dim borrar As DataTable = rutas.Filter(New StringFilterItem("IDArticulo", id))
+                If borrar.Rows.Count > 0 Then rutas.Delete(borrar)
+            Next
+        End Try
+    End Sub
+
     <Test()> Public Sub LaImplosionMuestraDondeSeUsaElComponente()
         form.NavigateToPrimaryKey(New Object() {"C4-MESA"})
         Pestaña("Implosion")
