@@ -168,7 +168,7 @@ Partial Public Class MntoTipoArticulos
                AreDifferents(Me.CurrentRow("CriterioValoracion"), Me.CurrentRow("CriterioValoracion", DataRowVersion.Original)) Then
                 ' Only the fields that changed are overwritten below. Any field that did not
                 ' change keeps whatever the constructor set from these arguments.
-                Dim dataCriterios As New Cyrinex.Expertis.Business.Negocio.TipoArticulo.DataActualizarTipoCriterios(Me.CurrentRow("IDTipo"), enumtaValoracionSalidas.Ninguno, enumtaValoracion.Valor_medio__Congelado_)
+                Dim dataCriterios As New Cyrinex.Expertis.Business.Negocio.TipoArticulo.DataActualizarTipoCriterios(Me.CurrentRow("IDTipo"), enumtaValoracionSalidas.Ninguno, CType(CInt(Me.CurrentRow("CriterioValoracion")), enumtaValoracion))
                 Dim campo As String = String.Empty
                 If AreDifferents(Me.CurrentRow("RecalcularValoracion"), Me.CurrentRow("RecalcularValoracion", DataRowVersion.Original)) Then
                     campo &= "el Recalculo de Valoración"

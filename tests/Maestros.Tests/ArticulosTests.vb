@@ -365,6 +365,29 @@
         End Try
     End Sub
 
+    <Test()> Public Sub ElRecalculoDelTipoLlevaASusArticulosElCriterioDelTipo()
+        Dim antes As DataTable = New Articulo().Filter(New StringFilterItem("IDTipo", "A4PT"))
+        Poner(New TipoArticulo(), New Object() {"A4PT"}, "CriterioValoracion", CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioUltCompra))
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MTIPOART"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"A4PT"})
+            form.CurrentRow("RecalcularValoracion") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracionSalidas.taMantenerPrecio)
+            Comando(form, "Ok")
+            StringAssert.Contains("¿Desea actualizar todos los articulos del mismo Tipo?", String.Join(" ", Mensajes.Textos))
+            Dim mesa As DataRow = New Articulo().SelOnPrimaryKey("A4-MESA").Rows(0)
+            Assert.AreEqual(2, CInt(mesa("RecalcularValoracion")))
+            Assert.AreEqual(4, CInt(mesa("CriterioValoracion")))
+        Finally
+            ShellSession.CloseForms()
+            Poner(New TipoArticulo(), New Object() {"A4PT"}, "CriterioValoracion", 3)
+            Poner(New TipoArticulo(), New Object() {"A4PT"}, "RecalcularValoracion", 1)
+            For Each dr As DataRow In antes.Rows
+                Poner(New Articulo(), New Object() {dr("IDArticulo")}, "CriterioValoracion", dr("CriterioValoracion"))
+                Poner(New Articulo(), New Object() {dr("IDArticulo")}, "RecalcularValoracion", dr("RecalcularValoracion"))
+            Next
+        End Try
+    End Sub
+
     <Test()> Public Sub LasSubfamiliasDeUnaFamiliaSeGuardanDesdeElTipo()
         Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MTIPOART"), SimpleMnto)
         Try
