@@ -56,10 +56,9 @@ Partial Public Class MntoTiposRuta
     Private Sub gridRutas_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridRutas.Click
         With Me.gridRutas
             Dim objArea As Janus.Windows.GridEX.GridArea = .HitTest()
-            ' A header click counts too, and every value is read from the current row, not from a
+            ' Only a cell click counts, and every value is read from the current row, not from a
             ' row under the pointer.
-            If objArea = Janus.Windows.GridEX.GridArea.Cell _
-                Or objArea = Janus.Windows.GridEX.GridArea.ColumnHeader Then
+            If objArea = Janus.Windows.GridEX.GridArea.Cell Then
                 Dim objColumn As Janus.Windows.GridEX.GridEXColumn = .ColumnFromPoint()
                 If Not IsNothing(objColumn) Then
                     Select Case objColumn.Key
@@ -90,6 +89,7 @@ Partial Public Class MntoTiposRuta
                                     ' Internal operations open modally, unlike the external form,
                                     ' which is opened through AccionAbrirVentana.
                                     objForm.ShowDialog()
+                                    objForm.Dispose()
                             End Select
                         Case "FrmUtillaje"
                             Dim objForm As New frmRutaUtillaje
@@ -111,6 +111,7 @@ Partial Public Class MntoTiposRuta
                             objForm.IDRutaOp = .GetValue("IDRutaOp")
                             objForm.IDOperacion = .GetValue("IdOperacion")
                             objForm.ShowDialog()
+                            objForm.Dispose()
                     End Select
                 End If
             End If

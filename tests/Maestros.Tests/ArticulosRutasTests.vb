@@ -39,6 +39,13 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnClicEnLaCabeceraDeLosParametrosNoAbreSuDialogo()
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MTIPORUTA"), SimpleMnto)
+        Dim abierto As Boolean = False
+        Mensajes.Dialogos("frmRutaParametro") = Sub(d As Form)
+                                                    abierto = True
+                                                    d.BeginInvoke(New MethodInvoker(AddressOf DirectCast(Control(d, "CmbCancel"), System.Windows.Forms.Button).PerformClick))
+                                                End Sub
         Try
             form.NavigateToPrimaryKey(New Object() {"R004T"})
             Dim grid As Grid = DirectCast(Control(form, "gridRutas"), Grid)
