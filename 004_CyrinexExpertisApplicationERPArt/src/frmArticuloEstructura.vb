@@ -93,7 +93,7 @@ Public Class frmArticuloEstructura
         Select Case e.Key
             Case "IDRuta"
                 ' Route search only offers routes of the item shown in the header.
-                e.Filter.Add("IDArticulo", FilterOperator.Equal, Me.fwiIdArticulo.Text, FilterType.Numeric)
+                e.Filter.Add(New StringFilterItem("IDArticulo", FilterOperator.Equal, Me.fwiIdArticulo.Text))
         End Select
     End Sub
 End Class
