@@ -174,6 +174,11 @@ Public Class frmGenArticulosCaracts
                 Contador += 1
             End If
         Next Control
+        If Contador < NtbCaracteristicas.Value Then
+            ExpertisApp.GenerateMessage("Seleccione al menos un valor en cada característica.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            GrdGenArticulos.DataSource = MDtFinal
+            Exit Sub
+        End If
         For Each Value1 As String In Listas(0).CheckedItems
             Dim Car1Id As String = SearchID(Value1.ToString)
             If NtbCaracteristicas.Value > 1 Then
@@ -327,6 +332,7 @@ Public Class frmGenArticulosCaracts
             Next
             Cursor = Cursors.Default
             ExpertisApp.GenerateMessage("Se han generado los artículos seleccionados.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Sub
 
@@ -350,7 +356,6 @@ Public Class frmGenArticulosCaracts
             If ExpertisApp.GenerateMessage("¿Desea generar los artículos seleccionados?", MessageBoxButtons.YesNo, _
                                            MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 SaveData()
-                Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         Else
             ExpertisApp.GenerateMessage("No se han seleccionado artículos para generar.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

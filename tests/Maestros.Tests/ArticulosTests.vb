@@ -349,6 +349,25 @@
         End Try
     End Sub
 
+    <Test()> Public Sub GenerarArticulosPideUnValorDeCadaCaracteristica()
+        Dim form As New Cyrinex.Expertis.Application.ERP.Articulos.frmGenArticulosCaracts
+        Try
+            form.IDArticulo = "A4-MESA"
+            form.DescArticulo = "Mesa"
+            form.IDTipo = "A4PT"
+            form.IDFamilia = "A4F1"
+            form.Show()
+            Application.DoEvents()
+            DirectCast(Control(Control(form, "CtrlCheckList1"), "chkTodos"), System.Windows.Forms.CheckBox).Checked = True
+            DirectCast(Control(form, "BtnRegenerar"), System.Windows.Forms.Button).PerformClick()
+            CollectionAssert.Contains(Mensajes.Textos, "Seleccione al menos un valor en cada característica.")
+            Assert.AreEqual(0, DirectCast(Control(form, "GrdGenArticulos"), Grid).RowCount)
+        Finally
+            form.Close()
+            form.Dispose()
+        End Try
+    End Sub
+
     <Test()> Public Sub ElCriterioDeValoracionDelTipoPasaASusArticulos()
         Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MTIPOART"), SimpleMnto)
         Try
