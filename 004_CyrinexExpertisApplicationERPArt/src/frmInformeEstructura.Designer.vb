@@ -96,7 +96,7 @@ Partial Public Class frmInformeEstructura
         'frmInformeEstructura
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
-        Me.ClientSize = New System.Drawing.Size(240, 96)
+        Me.ClientSize = New System.Drawing.Size(266, 140)
         Me.Controls.Add(Me.cmdImprimir)
         Me.Controls.Add(Me.cmdCancelar)
         Me.Controls.Add(Me.lblfwiAlmacenPrimario)
