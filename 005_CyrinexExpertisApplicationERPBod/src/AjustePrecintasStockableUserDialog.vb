@@ -45,7 +45,7 @@ Public Class AjustePrecintasStockableUserDialog
         End If
 
         If AjustePositivo Then
-            If Not ValidarAjustePositivo(dttLotes) Then
+            If ValidarAjustePositivo(dttLotes) Then
                 ExpertisApp.GenerateMessage("El rango de valores de la indicados ya existe en stock.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return False
             End If
@@ -61,8 +61,9 @@ Public Class AjustePrecintasStockableUserDialog
     End Function
 
     ''' <summary>
-    ''' Returns True as soon as one row with both bounds lies inside a range of the same lot. Rows
-    ''' missing either bound are skipped. With no such row it returns False.
+    ''' Returns True as soon as one row with both bounds lies inside a range in stock of the same lot
+    ''' (ranges added in the dialog left out). Rows missing either bound are skipped. With no such
+    ''' row it returns False.
     ''' </summary>
     Protected Function ValidarAjustePositivo(ByVal dttLotes As DataTable) As Boolean
         Dim flt As Filter
@@ -78,7 +79,7 @@ Public Class AjustePrecintasStockableUserDialog
                 Me.RangoPrecintas.RowFilter = flt.Compose(New Cyrinex.Expertis.Engine.AdoFilterComposer)
                 Dim vrwRango As DataRowView
                 For Each vrwRango In Me.RangoPrecintas
-                    If rwNew("NDesde") >= vrwRango("NPrecintaDesde") AndAlso rwNew("NHasta") <= vrwRango("NPrecintaHasta") Then
+                    If Not CBool(vrwRango("Nuevo")) AndAlso rwNew("NDesde") >= vrwRango("NPrecintaDesde") AndAlso rwNew("NHasta") <= vrwRango("NPrecintaHasta") Then
                         Return True
                     End If
                 Next
