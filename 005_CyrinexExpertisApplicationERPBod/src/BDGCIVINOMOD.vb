@@ -65,11 +65,11 @@ Public Class BdgCIVinoMOD
         ' A date bound is added only when that box has a value, so either end of the range can be
         ' left open.
         If Length(Me.clbFechadesde.Value) > 0 Then
-            e.Filter.Add("FechaOperacion", FilterOperator.GreaterThan, Me.clbFechadesde.Value, FilterType.Date)
+            e.Filter.Add("FechaOperacion", FilterOperator.GreaterThanOrEqual, Me.clbFechadesde.Value, FilterType.Date)
 
         End If
         If Length(Me.clbFechaHasta.Value) > 0 Then
-            e.Filter.Add("FechaOperacion", FilterOperator.LessThan, Me.clbFechaHasta.Value, FilterType.Date)
+            e.Filter.Add("FechaOperacion", FilterOperator.LessThanOrEqual, Me.clbFechaHasta.Value, FilterType.Date)
         End If
         e.Filter.Add("TipoOperacion", FilterOperator.Equal, Me.AdvTipoOperacion.Text, FilterType.String)
         e.Filter.Add("Articulo", FilterOperator.Equal, Me.AdvArticulo.Text, FilterType.String)
