@@ -65,6 +65,7 @@ Public Class BdgAnalisisFinca
     Protected Overrides Sub RefreshData(Optional ByVal Action As DataProviderActions = DataProviderActions.CurrentData, Optional ByVal EnableEditEvents As Boolean = True)
 
         tvwFincas.Nodes.Clear()
+        mFincasSeleccion.Clear()
         grdVariables.DataSource = Nothing
 
         mFincas = (New Cyrinex.Expertis.Business.Bodega.BdgFinca).Filter(Nothing, Nothing, Nothing)
@@ -331,6 +332,7 @@ Public Class BdgAnalisisFinca
                 Me.Cursor = Cursors.Default
                 ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
+                mMatrizSeleccion.Clear()
                 Me.Cursor = Cursors.Default
             End Try
         End If
