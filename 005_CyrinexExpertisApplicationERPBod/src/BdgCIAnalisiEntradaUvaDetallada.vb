@@ -385,8 +385,20 @@ Public Class BdgCIAnalisiEntradaUvaDetallada
                     fwiDeclaradoTinta.Value = iDeclaradoTinta
 
                 Case enumDetalleEntradaUva.DeclaradoEnFinca
+                    Dim iDeclaradoBlanca As Double
+                    Dim iDeclaradoTinta As Double
+
+                    iDeclaradoBlanca = CType(Grid.GetTotal(Grid.Columns("DeclaradoBlanca"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
+                    iDeclaradoTinta = CType(Grid.GetTotal(Grid.Columns("DeclaradoTinta"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
+                    txtTotalNeto.Value = iDeclaradoBlanca + iDeclaradoTinta
+                    fwiDeclaradoBlanca.Value = iDeclaradoBlanca
+                    fwiDeclaradoTinta.Value = iDeclaradoTinta
 
             End Select
+        Else
+            txtTotalNeto.Value = 0
+            fwiDeclaradoBlanca.Value = 0
+            fwiDeclaradoTinta.Value = 0
         End If
 
         ' Means are computed only when the total is above zero, so the divisions below never

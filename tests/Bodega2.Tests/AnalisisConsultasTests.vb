@@ -104,4 +104,17 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>A query that finds no intake after one that did shows a net of 0.</summary>
+    <Test()> Public Sub ConsultaAnalisisEntradaUvaDetalladaVaciaNoDejaElTotalAnterior()
+        Try
+            Dim form As CIMnto = Consulta("BDGCIANALISIENTRADAUVADET", True)
+            Assert.Greater(CDbl(Pantallas.Control(Of NumericTextBox)(form, "txtTotalNeto").Value), 0)
+            Pantallas.Control(Of CalendarBox)(form, "CldFechaD").Value = #1/1/2030#
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Assert.AreEqual(0, CDbl(Pantallas.Control(Of NumericTextBox)(form, "txtTotalNeto").Value))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
