@@ -117,7 +117,7 @@ Partial Class BdgCIAnalisisEntradaUva
     '
     'Grid
     '
-    Me.Grid.DataSource = Me.AdvNEntradaD
+    Me.Grid.DataSource = Nothing
     GridEXLayout1.LayoutString = "<GridEXLayoutData><RootTable><Columns Collection=""true"">" & _
         "<Column0 ID=""IdEntrada""><Caption>IdEntrada</Caption><DataMember>IdEntrada</DataMember><Key>IdEntrada</Key><Position>0</Position><Visible>False</Visible></Column0>" & _
         "<Column1 ID=""NEntrada""><Caption>NEntrada</Caption><DataMember>NEntrada</DataMember><Key>NEntrada</Key><Position>1</Position></Column1>" & _
