@@ -81,6 +81,7 @@ Public Class BdgCICierreBodega
         Dim frm As New frmFechaBorradoCierre
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
+            Try
             ' The chosen date, formatted dd/MM/yyyy, fills the | placeholder in the confirmation
             ' text.
             If ExpertisApp.GenerateMessage("Se eliminará el Cierre para la fecha seleccionada (|). ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Question, Format(frm.cbxFechaCierre.Value, "dd/MM/yyyy")) = Windows.Forms.DialogResult.Yes Then
@@ -94,6 +95,9 @@ Public Class BdgCICierreBodega
             Else
                 ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
+            Finally
+                Me.Cursor = Cursors.Default
+            End Try
         Else
             ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
@@ -212,7 +216,7 @@ Public Class BdgCICierreBodega
 
     Private Sub AccionAbrirHistoricoCosteElaboracion()
         Dim frm As New frmCosteVendimiaHist
-        frm.IDVino = CType(Me.Grid.Value("IDVino"), Guid)
+        frm.IDVino = If(IsDBNull(Me.Grid.Value("IDVino")), Guid.Empty, CType(Me.Grid.Value("IDVino"), Guid))
         frm.ShowDialog()
     End Sub
 
