@@ -143,9 +143,11 @@ Partial Public Class BdgCICosteElaboracion
     End Sub
 
     Private Sub AccionAbrirHistoricoCosteElaboracion()
-        Dim frmCosteVendimiaHist As New frmCosteVendimiaHist
-        frmCosteVendimiaHist.IDVino = CType(CType(Me.Grid, GridBase).Value("IDVino"), Guid)
-        frmCosteVendimiaHist.ShowDialog()
+        If Length(Me.Grid.GetValue("IDVino").ToString()) > 0 Then
+            Dim frmCosteVendimiaHist As New frmCosteVendimiaHist
+            frmCosteVendimiaHist.IDVino = CType(CType(Me.Grid, GridBase).Value("IDVino"), Guid)
+            frmCosteVendimiaHist.ShowDialog()
+        End If
     End Sub
 
     Private Sub AccionAbrirDesglose()
