@@ -107,7 +107,7 @@ Public Class BdgCICosteEstanciaHist
     End Sub
 
     Private Sub AccionAbrirDesglose()
-        If Length(Me.Grid.GetValue("IDVino").ToString) > 0 Then
+        If Length(Nz(Me.Grid.GetValue("IDVino"), String.Empty).ToString) > 0 Then
             If ExpertisApp.IsFormOpen("BDGCOSTE") Then ExpertisApp.CloseForm("BDGCOSTE")
             ' IDVino is a Guid, so it is filtered with GuidFilterItem rather than a plain
             ' FilterItem.
