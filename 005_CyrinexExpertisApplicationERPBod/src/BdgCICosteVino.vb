@@ -393,6 +393,9 @@ Public Class BdgCICosteVino
             Me.Grid.AddCheckColumnToDataSource(dt)
             Me.Grid.DataSource = dt
             Me.GridVinos.DataSource = Nothing
+            If Me.chkFiltroLocal.Checked Then
+                mCurrentData = dt.Copy()
+            End If
         End If
 
         Dim hora As TimeSpan = DateTime.Now.Subtract(FechaHoraIniciado)
@@ -608,8 +611,8 @@ Public Class BdgCICosteVino
     End Sub
 
     Protected Overridable Sub AccionExportExcelVinos()
-        ' The wine grid is bound to a DataView in Grid_Click, so the table is taken from the view.
-        ExportToExcel(CType(Me.GridVinos.DataSource, DataView).Table)
+        ' The wine grid is bound to a DataView in Grid_Click, so the rows the view shows are taken from it.
+        ExportToExcel(CType(Me.GridVinos.DataSource, DataView).ToTable())
     End Sub
 
     Protected Overridable Sub AccionExportExcel()
