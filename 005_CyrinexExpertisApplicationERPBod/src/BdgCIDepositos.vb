@@ -147,9 +147,11 @@ Public Class BdgCIDepositos
     End Sub
 
     Private Sub AccionAbrirHistoricoCosteElaboracion()
-        Dim f As New frmCosteVendimiaHist()
-        f.IDVino = CType(Grid.Value("IDVino"), Guid)
-        f.ShowDialog()
+        If Not IsDBNull(Grid.Value("IDVino")) Then
+            Dim f As New frmCosteVendimiaHist()
+            f.IDVino = CType(Grid.Value("IDVino"), Guid)
+            f.ShowDialog()
+        End If
     End Sub
 
     Private Sub AccionAbrirDesglose()
