@@ -211,8 +211,9 @@ Public Class BdgCIDepositosEnFecha
 
     End Sub
     Protected Overridable Sub AccionAbrirHistoricoCosteElaboracion()
+        ' A row without a wine (an empty tank) opens nothing.
+        If IsDBNull(Grid.Value("IDVino")) Then Exit Sub
         Dim f As New frmCosteVendimiaHist
-        ' Expects the current row to hold an IDVino Guid, because a DBNull value cannot be cast.
         f.IDVino = CType(Grid.Value("IDVino"), Guid)
         f.ShowDialog()
     End Sub
@@ -430,7 +431,7 @@ Public Class BdgCIDepositosEnFecha
 
         If chkVerDetalleVinos.Checked Then
             If Not MyAdditionalPanel.Visible Then MyAdditionalPanel.Visible = True
-            IdVino = CType(Grid.GetValue("IDVino"), Guid)
+            If Not IsDBNull(Grid.GetValue("IDVino")) Then IdVino = CType(Grid.GetValue("IDVino"), Guid)
             BdgVinoOrigen1.SetIDVino(New Guid() {IdVino}, Nothing)
             GeneralPanelAdicional.SeleccionarPanel(MyAdditionalPanel, "Detalle Vinos", True)
         Else
