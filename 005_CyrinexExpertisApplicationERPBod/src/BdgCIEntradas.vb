@@ -213,8 +213,8 @@ Partial Public Class BdgCIEntradas
             End If
             Me.Grid.Columns("Empresa").Visible = False
         Else
+            Me.Grid.Columns("Empresa").Visible = True
             If Me.Grid.RootTable.Groups.Count = 0 Then
-                Me.Grid.Columns("Empresa").Visible = True
                 Me.Grid.RootTable.Groups.Clear()
                 Dim p As New GridEXGroup
                 p.Column = Me.Grid.Columns("Empresa")
