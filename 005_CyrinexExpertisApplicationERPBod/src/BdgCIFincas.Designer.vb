@@ -148,7 +148,7 @@ Partial Class BdgCIFincas
         '
         'advIDFincaPadre
         '
-        Me.TryDataBinding(Me.advIDFincaPadre, New System.Windows.Forms.Binding("Text", Me, "IDFinca", True))
+        Me.TryDataBinding(Me.advIDFincaPadre, New System.Windows.Forms.Binding("Text", Me, "IDFincaPadre", True))
         Me.advIDFincaPadre.DisabledBackColor = System.Drawing.Color.White
         Me.advIDFincaPadre.EntityName = "BdgFinca"
         Me.advIDFincaPadre.Location = New System.Drawing.Point(344, 24)
