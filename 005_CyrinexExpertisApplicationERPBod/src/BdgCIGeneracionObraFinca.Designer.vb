@@ -176,7 +176,7 @@ Partial Class BdgCIGeneracionObraFinca
         '
         'advIDFincaPadre
         '
-        Me.TryDataBinding(Me.advIDFincaPadre, New System.Windows.Forms.Binding("Value", Me, "IDFinca", True))
+        Me.TryDataBinding(Me.advIDFincaPadre, New System.Windows.Forms.Binding("Value", Me, "IDFincaPadre", True))
         Me.advIDFincaPadre.DisabledBackColor = System.Drawing.Color.White
         Me.advIDFincaPadre.EntityName = "BdgFinca"
         Me.advIDFincaPadre.Location = New System.Drawing.Point(314, 31)
