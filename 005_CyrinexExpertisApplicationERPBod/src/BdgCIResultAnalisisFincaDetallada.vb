@@ -187,6 +187,8 @@ Public Class BdgCIResultAnalisisFincaDetallada
                     Me.Grid.DataSource = datosView
                     ConfiguracionGrid()
 
+                Else
+                    Me.Grid.DataSource = Nothing
                 End If
             End If
             ' The layout captured before the rebuild is restored only when the template has not

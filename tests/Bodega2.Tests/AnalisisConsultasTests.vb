@@ -92,6 +92,19 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>A query that finds no analysis after one that did leaves the grid without rows.</summary>
+    <Test()> Public Sub ConsultaAnalisisFincaDetalladaVaciaNoDejaLasFilasAnteriores()
+        Try
+            Dim form As CIMnto = Consulta("BDGCIRESULTANALISISFINCADET", True)
+            Assert.Greater(form.Grid.RowCount, 0)
+            Pantallas.Control(Of CalendarBox)(form, "CldFechaD").Value = #1/1/2030#
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Assert.AreEqual(0, form.Grid.RowCount)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     ''' <summary>By intake each has its degree, E-0002 none; the net of the three is 6000.</summary>
     <Test()> Public Sub ConsultaAnalisisEntradaUvaDetalladaMuestraLaPlantilla()
         Try
