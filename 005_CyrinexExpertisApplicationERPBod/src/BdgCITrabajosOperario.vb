@@ -87,17 +87,18 @@ Public Class BdgCITrabajosOperario
         Dim nArea As Janus.Windows.GridEX.GridArea = Grid.HitTest
         Dim column As Janus.Windows.GridEX.GridEXColumn
 
-        If (nArea = Janus.Windows.GridEX.GridArea.ColumnHeader) Then
+        If (nArea = Janus.Windows.GridEX.GridArea.Cell) Then
             column = Grid.ColumnFromPoint()
             If Not IsNothing(column) Then
                 Select Case column.Key
-                    ' Only a click in the column header area is handled. The text shown is the
+                    ' Only a click in a grid cell is handled. The text shown is the
                     ' current row's Texto, and a null value shows as empty text.
                     Case "BtnParte"
                         Dim fTexto As New FormularioTexto
                         fTexto.Texto = Grid.GetValue("Texto") & String.Empty
                         fTexto.SoloLectura = True
                         fTexto.ShowDialog()
+                        fTexto.Dispose()
                     Case Else
                 End Select
             End If
