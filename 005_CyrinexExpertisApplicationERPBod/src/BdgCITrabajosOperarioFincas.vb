@@ -83,6 +83,7 @@ Public Class BdgCITrabajosOperarioFincas
                         Parte.SoloLectura = True
 
                         Parte.ShowDialog()
+                        Parte.Dispose()
                 End Select
             End If
         End If
