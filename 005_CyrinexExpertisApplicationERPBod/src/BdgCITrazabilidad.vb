@@ -93,7 +93,7 @@ Partial Public Class BdgCITrazabilidad
         ' Checking this radio fires rb_CheckedChanged, so the Componente filters are shown before
         ' the query runs.
         rbComponente.Checked = True
-        LoadArtLote(CType(Me.grdLotes.GetValue("Material"), String), CType(Me.grdLotes.GetValue("LoteMaterial"), String))
+        LoadArtLote(Me.grdLotes.GetValue("Material") & String.Empty, Me.grdLotes.GetValue("LoteMaterial") & String.Empty)
     End Sub
     Private Sub AccionAbrirAlbaran()
         Dim row As Janus.Windows.GridEX.GridEXRow = Me.grdSalidas.GetRow
@@ -246,6 +246,7 @@ Partial Public Class BdgCITrazabilidad
             If Not Me.IDVinoParams Is Nothing AndAlso Me.IDVinoParams.Count > 0 Then
                 ReDim IDVinos(Me.IDVinoParams.Count - 1)
                 Me.IDVinoParams.CopyTo(IDVinos, 0)
+                Me.IDVinoParams = New Guid() {}
             Else
                 Dim de As New Cyrinex.Expertis.Engine.BE.DataEngine
                 Dim dt As DataTable = de.RetrieveData(strQuery, Nothing, filtro, Nothing, False)

@@ -33,6 +33,24 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>Opened by the deposits' query on D005A's T25, then asked for the lot T24: T24's wine, no longer T25's.</summary>
+    <Test()> Public Sub TrazabilidadAbiertaConSuVinoSigueElLoteQueSePideDespues()
+        Dim consulta As CIMnto = DirectCast(Pantallas.Abrir("BDGCIDEPOSITOS"), CIMnto)
+        Try
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(consulta, "ExecuteQuery"))
+            consulta.Grid.Row = Pantallas.Fila(consulta.Grid, "IDDeposito", "D005A")
+            Pantallas.SinMensajes(Sub() Pantallas.AccionDeRejilla(consulta.Grid, "Abrir Trazabilidad").Invoke())
+            Dim traza As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = "BdgCITrazabilidad")
+            Dim vinos As Janus.Windows.GridEX.GridEX = Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(Pantallas.Control(Of Control)(traza, "BdgOrigenVino1"), "grdVinos")
+            CollectionAssert.AreEqual(New String() {"T25"}, Pantallas.Columna(vinos, "Lote"))
+            Pantallas.Campo(Of Control)(traza, "txtLote").Text = "T24"
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(traza, "ExecuteQuery"))
+            CollectionAssert.AreEqual(New String() {"T24"}, Pantallas.Columna(vinos, "Lote"))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     ''' <summary>Opened from its menu, by a seal of the seals' lot PR085 (R, 1000 to 1199) put on T26: T26's sale.</summary>
     <Test()> Public Sub TrazabilidadPorPrecintaLlegaALaVentaDelVinoPrecintado()
         Dim form As Form = Pantallas.Abrir("BDGCITR")
