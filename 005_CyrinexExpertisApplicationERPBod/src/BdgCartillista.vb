@@ -221,10 +221,10 @@ Partial Public Class BdgCartillista
             stCrearExplotador = New Business.Bodega.BdgCartillista.stCrearExplotador(CStr(fExplotador.IDExplotador) & String.Empty, CStr(fExplotador.DescExplotador) & String.Empty)
             dtmNuevoExplotadorFincas = ExpertisApp.ExecuteTask(Of Business.Bodega.BdgCartillista.stCrearExplotador, DataTable)(AddressOf Business.Bodega.BdgCartillista.CrearExplotador, stCrearExplotador)
 
-            ' The grower's operator field is set to the chosen code before the creation result
+            ' The grower's operator field is set to the chosen code once the creation result
             ' is checked.
-            Me.advExplotadorFincas.Value = fExplotador.IDExplotador
             If Not dtmNuevoExplotadorFincas Is Nothing AndAlso dtmNuevoExplotadorFincas.Rows.Count > 0 Then
+                Me.advExplotadorFincas.Value = fExplotador.IDExplotador
                 If ExpertisApp.GenerateMessage(String.Format("Se ha generado el explotador {0}. ¿Desea abrir su mantenimiento?", dtmNuevoExplotadorFincas.Rows(0)("IDExplotadorFincas")), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     AbrirExplotador(CStr(dtmNuevoExplotadorFincas.Rows(0)("IDExplotadorFincas")))
                 End If
@@ -646,7 +646,8 @@ Partial Public Class BdgCartillista
             Try
                 cartillaVendimia.Update(dt)
             Catch ex As Exception
-
+                ExpertisApp.GenerateMessage(ex.Message)
+                Exit Sub
             End Try
         Else
             Dim cartillaVendimia As Business.Bodega.BdgCartillistaVendimia
