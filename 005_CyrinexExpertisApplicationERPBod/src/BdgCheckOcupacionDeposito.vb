@@ -187,13 +187,13 @@ Public Class BdgCheckOcupacionDeposito
             filtro.Add("IDDeposito", dr("IDDeposito"))
             dttDatosDeposito = tbBdgDepositoVino.Filter(filtro)
             If Not dttDatosDeposito Is Nothing AndAlso dttDatosDeposito.Rows.Count = 1 Then
-                ' The row is imported before the wine lookup, so it stays in the result even when
-                ' no wine is found, with its article and warehouse columns left empty.
-                result.ImportRow(dr)
+                ' The row is imported only when its wine is found, with its article and warehouse
+                ' columns taken from that wine.
                 filtro.Clear()
                 filtro.Add("IDVino", dttDatosDeposito.Rows(0)("IDVino"))
                 dttDatosVino = tbBdgVino.Filter(filtro)
                 If Not dttDatosVino Is Nothing AndAlso dttDatosVino.Rows.Count > 0 Then
+                    result.ImportRow(dr)
                     result.Rows(result.Rows.Count - 1)("IDArticulo") = dttDatosVino.Rows(0)("IDArticulo")
                     result.Rows(result.Rows.Count - 1)("IDAlmacen") = dttDatosVino.Rows(0)("IDAlmacen")
                 End If
