@@ -120,10 +120,11 @@ Partial Public Class BdgCtrlOperacion
 
     Protected Overridable Sub Form_RecordUpdating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mFormularioPadre.RecordUpdating
 
-        ' The per-wine imputation grids are unlinked before saving. They are linked again only
-        ' in RecordUpdated.
+        ' The per-wine imputation grids are unlinked before saving. They are linked again in
+        ' RecordUpdated, or here when the save is cancelled.
         VaciarEntidadesOperacionVinoImputaciones()
         e.Cancel = Not ValidarOperacion()
+        If e.Cancel Then AsignarEntidadesOperacionVinoImputaciones()
 
     End Sub
 
@@ -163,7 +164,7 @@ Partial Public Class BdgCtrlOperacion
         dttDepositos = DirectCast(Me.GrdOperacionDestino.DataSource, DataTable)
 
         'Solo si ha seleccionado una operación de entrada comprobamos mezcla
-        If Me.AdvIDTipoOperacion.SelectedRow("TipoMovimiento") <> Cyrinex.Expertis.Business.Bodega.TipoMovimiento.Nacimiento Then
+        If Me.AdvIDTipoOperacion.SelectedRow IsNot Nothing AndAlso Me.AdvIDTipoOperacion.SelectedRow("TipoMovimiento") <> Cyrinex.Expertis.Business.Bodega.TipoMovimiento.Nacimiento Then
             'Si se ha solicitado la mezcla de vinos en los depositos, se comprueba si existe algún centro con vino
             If (Not dttDepositos Is Nothing AndAlso dttDepositos.Rows.Count > 0) Then
                 ' Every destination tank row is sent for checking. A non-empty result lists
@@ -427,11 +428,11 @@ Partial Public Class BdgCtrlOperacion
         If blnRecalcular Then
             r = (From row As DataRow In dtt.AsEnumerable _
                         Where row.RowState <> DataRowState.Deleted AndAlso _
-                            row.Item(FieldIDLineaMaterial).ToString.Equals(ID)).Select(Function(row) row).ToList()
+                            row.Item(FieldIDLineaMaterial).ToString.Equals(ID.ToString)).Select(Function(row) row).ToList()
             If Length(Lote) > 0 AndAlso Length(Ubicacion) > 0 Then
                 r = (From row As DataRow In dtt.AsEnumerable _
                                         Where row.RowState <> DataRowState.Deleted AndAlso _
-                                            row.Item(FieldIDLineaMaterial).ToString.Equals(ID) AndAlso _
+                                            row.Item(FieldIDLineaMaterial).ToString.Equals(ID.ToString) AndAlso _
                                              row("Lote") & String.Empty = Lote AndAlso _
                                     row("Ubicacion") & String.Empty = Ubicacion).Select(Function(row) row).ToList()
             End If
@@ -451,7 +452,7 @@ Partial Public Class BdgCtrlOperacion
                 ' nothing, and a fresh row is added below.
                 rBorrar = (From row As DataRow In dtt.AsEnumerable _
                               Where row.RowState <> DataRowState.Deleted AndAlso _
-                                row.Item(FieldIDLineaMaterial).ToString.Equals(ID) AndAlso _
+                                row.Item(FieldIDLineaMaterial).ToString.Equals(ID.ToString) AndAlso _
                                     row("Lote") & String.Empty = LoteAnterior AndAlso _
                                     row("Ubicacion") & String.Empty = UbicacionAnterior).Select(Function(row) row).ToList()
                 If Not (rBorrar Is Nothing OrElse rBorrar.Count <> 1) Then
@@ -465,7 +466,7 @@ Partial Public Class BdgCtrlOperacion
                 If Not dtt Is Nothing Then
                     r = (From row As DataRow In dtt.AsEnumerable _
                                         Where row.RowState <> DataRowState.Deleted AndAlso _
-                                            row.Item(FieldIDLineaMaterial).ToString.Equals(ID) AndAlso _
+                                            row.Item(FieldIDLineaMaterial).ToString.Equals(ID.ToString) AndAlso _
                                             row("Lote") & String.Empty = Lote AndAlso _
                                     row("Ubicacion") & String.Empty = Ubicacion).Select(Function(row) row).ToList()
 
