@@ -57,8 +57,8 @@ Partial Public Class BdgCtrlOperacion
             If Not mdtLotesMaterial Is Nothing Then
                 ' These handlers fire once: the first change or deletion in the lot table detaches
                 ' both.
-                AddHandler mdtLotesMaterial.RowChanged, AddressOf LotesMaterialModificado
-                AddHandler mdtLotesMaterial.RowDeleted, AddressOf LotesMaterialModificado
+                AddHandler mdtLotesMaterial.RowChanged, AddressOf LotesMaterialModificadoHandler
+                AddHandler mdtLotesMaterial.RowDeleted, AddressOf LotesMaterialModificadoHandler
             End If
         ElseIf Not data.OperacionMaterialLotes Is Nothing AndAlso data.OperacionMaterialLotes.Rows.Count > 0 Then
             For Each dr As DataRow In data.OperacionMaterialLotes.Rows
@@ -79,8 +79,8 @@ Partial Public Class BdgCtrlOperacion
         If GotoRecord Then
             mdtLotesVinoMaterial = data.OperacionVinoMaterialLotes
             If Not mdtLotesVinoMaterial Is Nothing Then
-                AddHandler mdtLotesVinoMaterial.RowChanged, AddressOf LotesVinoMaterialModificado
-                AddHandler mdtLotesVinoMaterial.RowDeleted, AddressOf LotesVinoMaterialModificado
+                AddHandler mdtLotesVinoMaterial.RowChanged, AddressOf LotesVinoMaterialModificadoHandler
+                AddHandler mdtLotesVinoMaterial.RowDeleted, AddressOf LotesVinoMaterialModificadoHandler
             End If
         ElseIf Not data.OperacionVinoMaterialLotes Is Nothing AndAlso data.OperacionVinoMaterialLotes.Rows.Count > 0 Then
             For Each dr As DataRow In data.OperacionVinoMaterialLotes.Rows
@@ -142,16 +142,24 @@ Partial Public Class BdgCtrlOperacion
     Protected Overridable Sub LotesVinoMaterialModificado()
         ' A lot change or deletion unhooks both handlers, so only the first modification is seen.
         If mdtLotesVinoMaterial IsNot Nothing Then
-            RemoveHandler mdtLotesVinoMaterial.RowChanged, AddressOf LotesVinoMaterialModificado
-            RemoveHandler mdtLotesVinoMaterial.RowDeleted, AddressOf LotesVinoMaterialModificado
+            RemoveHandler mdtLotesVinoMaterial.RowChanged, AddressOf LotesVinoMaterialModificadoHandler
+            RemoveHandler mdtLotesVinoMaterial.RowDeleted, AddressOf LotesVinoMaterialModificadoHandler
         End If
     End Sub
 
     Protected Overridable Sub LotesMaterialModificado()
         If mdtLotesMaterial IsNot Nothing Then
-            RemoveHandler mdtLotesMaterial.RowChanged, AddressOf LotesMaterialModificado
-            RemoveHandler mdtLotesMaterial.RowDeleted, AddressOf LotesMaterialModificado
+            RemoveHandler mdtLotesMaterial.RowChanged, AddressOf LotesMaterialModificadoHandler
+            RemoveHandler mdtLotesMaterial.RowDeleted, AddressOf LotesMaterialModificadoHandler
         End If
+    End Sub
+
+    Private Sub LotesVinoMaterialModificadoHandler(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+        Me.LotesVinoMaterialModificado()
+    End Sub
+
+    Private Sub LotesMaterialModificadoHandler(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+        Me.LotesMaterialModificado()
     End Sub
 
     Protected Overridable Sub PosicionarPrimeraLinea()
