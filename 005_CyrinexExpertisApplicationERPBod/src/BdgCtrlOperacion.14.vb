@@ -75,7 +75,7 @@ Partial Public Class BdgCtrlOperacion
                     AbrirOperacionGenerada(oDatalSplit, AbrirFormulario, MensajeOpGenerada)
                 End If
 
-            ElseIf Not oDatalSplit.logPropuesta.CreatedElements Is Nothing AndAlso oDatalSplit.logPropuesta.CreatedElements.Count > 0 Then
+            ElseIf Not oDatalSplit.logPropuesta Is Nothing AndAlso Not oDatalSplit.logPropuesta.CreatedElements Is Nothing AndAlso oDatalSplit.logPropuesta.CreatedElements.Count > 0 Then
                 'Si se ha generado alguna operación abrimos el formulario de ella.
                 AbrirOperacionGenerada(oDatalSplit, AbrirFormulario, MensajeOpGenerada)
             End If
