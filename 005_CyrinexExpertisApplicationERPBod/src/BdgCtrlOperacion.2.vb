@@ -68,6 +68,10 @@ Partial Public Class BdgCtrlOperacion
                         If Not Value.Columns.Contains("NOperacion") Then Value.Columns.Add("NOperacion", GetType(System.String))
                     End If
 
+                    If Me.mCurrentData IsNot Nothing Then
+                        RemoveHandler Me.mCurrentData.ColumnChanging, AddressOf Me.CurrentDataColumnChanging
+                        RemoveHandler Me.mCurrentData.ColumnChanged, AddressOf Me.CurrentDataColumnChanged
+                    End If
                     Me.mCurrentData = Value
 
                     ' These handlers are attached on every assignment. Each handler removes itself
@@ -88,11 +92,12 @@ Partial Public Class BdgCtrlOperacion
         End Set
     End Property
     ''' <summary>
-    ''' Opens an edit on mCurrentRow, not on the row that raised the event. It expects a current row
-    ''' to be set.
+    ''' Opens an edit on mCurrentRow, not on the row that raised the event. If no current row is
+    ''' set, the row that raised the event becomes the current row.
     ''' </summary>
     Protected Overridable Sub CurrentDataColumnChanging(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        RemoveHandler mCurrentData.ColumnChanging, AddressOf Me.CurrentDataColumnChanging
+        RemoveHandler DirectCast(sender, DataTable).ColumnChanging, AddressOf Me.CurrentDataColumnChanging
+        If Me.mCurrentRow Is Nothing Then Me.mCurrentRow = e.Row
         Me.mCurrentRow.BeginEdit()
     End Sub
     ''' <summary>
@@ -100,7 +105,7 @@ Partial Public Class BdgCtrlOperacion
     ''' the overridable hook.
     ''' </summary>
     Protected Overridable Sub CurrentDataColumnChanged(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
-        RemoveHandler mCurrentData.ColumnChanged, AddressOf Me.CurrentDataColumnChanged
+        RemoveHandler DirectCast(sender, DataTable).ColumnChanged, AddressOf Me.CurrentDataColumnChanged
         Me.mCurrentRow.EndEdit()
         Me.RegistroCabeceraModificado(e.Column.ColumnName)
     End Sub
