@@ -445,8 +445,8 @@ Partial Public Class BdgCtrlOperacion
                 If Not IsNothing(ll) AndAlso ll.Count > 0 Then
                     For Each entry As Grid In ll
                         If Not entry.Name = GrdOperacionVinoAnalisis.Name Then entry.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
-                        If Not entry.Name = GrdOperacionVinoAnalisis.Name Then entry.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
-                        entry.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
+                        entry.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
+                        If Not entry.Name = GrdOperacionVinoAnalisis.Name Then entry.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
                     Next
                 End If
             End If
