@@ -71,7 +71,7 @@ Partial Public Class BdgCtrlOperacion
         ' This runs after the Select Case and overrides it. While the type requires a production
         ' order and either the order or a quantity above zero is missing, both grids are
         ' editable. This holds even for SinOrigen, SinMovimiento and SinDestino.
-        If AdvIDTipoOperacion.SelectedRow()("RequiereOF") AndAlso ([Global].Length(AdvIDOrden.Value) = 0 OrElse [Global].Nz(NtbCantidadOF.Value, 0) <= 0) Then
+        If [Global].Nz(AdvIDTipoOperacion.SelectedRow()("RequiereOF"), False) AndAlso ([Global].Length(AdvIDOrden.Value) = 0 OrElse [Global].Nz(NtbCantidadOF.Value, 0) <= 0) Then
           EnableGrid(GrdOperacionOrigen, True)
           EnableGrid(GrdOperacionDestino, True)
         End If
@@ -197,11 +197,19 @@ Partial Public Class BdgCtrlOperacion
   End Sub
 
   ''' <summary>
-  ''' Both the order selection and the quantity trigger the import. Each run appends new rows and
+  ''' Both the order selection and a changed quantity trigger the import. Each run appends new rows and
   ''' removes none, so repeating it adds the order's lines again.
   ''' </summary>
   Protected Overridable Sub NtbCantidadOF_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles NtbCantidadOF.Validated
+    If Object.Equals(NtbCantidadOF.Value, mCantidadOFEntrada) Then Exit Sub
     ImportarDatosOF()
+  End Sub
+
+  ' The quantity the field held when it was entered: leaving it unchanged imports nothing again.
+  Private mCantidadOFEntrada As Object
+
+  Private Sub NtbCantidadOF_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NtbCantidadOF.Enter
+    mCantidadOFEntrada = NtbCantidadOF.Value
   End Sub
 
   Protected Overridable Sub ImportarDatosOF()
