@@ -57,12 +57,10 @@ Partial Public Class BdgCtrlOperacion
         ElseIf key = "IDDeposito" OrElse key = "Lote" Then
 
         ElseIf key = "IDBarrica" Then
-            If sender.name = Me.GrdOperacionOrigen.Name Then
-                Return
-            End If
-            ' A NoBorder button style marks the barrel cell as already locked, so it is read as a
-            ' saved line. The origin grid returned earlier and is never cancelled here.
-            registroGuardado = (e.Column.ButtonStyle = Janus.Windows.GridEX.ButtonStyle.NoBorder)
+            If sender.name <> Me.GrdOperacionOrigen.Name Then
+            ' The button style is shared by all rows, so the lock is worked out for each row.
+            ' The origin grid skips this block and is never cancelled here.
+            registroGuardado = False
             If Not registroGuardado Then
                 If sender.Row > -1 Then
                     registroGuardado = CBool(Nz(sender.Value("UsarBarricaComoLote"), False))
@@ -79,9 +77,9 @@ Partial Public Class BdgCtrlOperacion
                     e.Column.ButtonStyle = Janus.Windows.GridEX.ButtonStyle.EllipsisButton
                 End If
             End If
-            ' Editing is cancelled whenever the cell counts as saved, including when it was
-            ' already NoBorder on entry.
+            ' Editing is cancelled whenever the cell counts as saved.
             e.Cancel = registroGuardado
+            End If
 
         ElseIf key = "QDeposito" OrElse key = "Cantidad" OrElse key = "Litros" Then
 
