@@ -154,7 +154,12 @@ Partial Public Class BdgCtrlOperacion
         If Not IsNewRow Then
             LstRows = CType(Grid.DataSource, DataTable).AsEnumerable.Where(Function(Fila) CType(Fila.Item(ColIDVino), Guid) = IDVinoExcluir).ToList
         ElseIf CType(Grid.DataSource, DataTable).Columns.Contains("IDVino") Then
-            LstRows = CType(Grid.DataSource, DataTable).AsEnumerable.Where(Function(Fila) CType(Fila.Item(ColIDVino), Guid) = Guid.Empty).ToList
+            ' Deleted lines and the line being checked are left out.
+            Dim Actual As DataRowView = TryCast(Grid.GetRow.DataRow, DataRowView)
+            LstRows = CType(Grid.DataSource, DataTable).AsEnumerable.Where(Function(Fila) Fila.RowState <> DataRowState.Deleted AndAlso (Actual Is Nothing OrElse Fila IsNot Actual.Row) AndAlso _
+                                                                                   Convert.ToString(Fila.Item("IDDeposito")) = Convert.ToString(Grid.GetValue("IDDeposito")) AndAlso _
+                                                                                   Convert.ToString(Fila.Item("IDArticulo")) = Convert.ToString(Grid.GetValue("IDArticulo")) AndAlso _
+                                                                                   Convert.ToString(Fila.Item("Lote")) = Convert.ToString(Grid.GetValue("Lote"))).ToList
         End If
 
         ' The message names the grid the repeat was found in.
@@ -219,7 +224,7 @@ Partial Public Class BdgCtrlOperacion
         ' as the same tank, item or lot.
         ListaDePosiciones = DT.AsEnumerable.Where(Function(fila) CBool((CType(fila.Item("IDDeposito"), String) = CType(Grid.GetValue("IDDeposito"), String)) AndAlso _
                                                                        (CType(fila.Item("IDArticulo"), String) = CType(Grid.GetValue("IDArticulo"), String)) AndAlso _
-                                                                       (CType(fila.Item("Lote"), String) = CType(Grid.GetValue("Lote"), String)) _
+                                                                       (Convert.ToString(fila.Item("Lote")) = Convert.ToString(Grid.GetValue("Lote"))) _
                                                                             )).ToList
 
 

@@ -89,4 +89,23 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>On a new racking (B098PAN), a second origin line of D093C (the same tank, item and lot: C933) is refused.</summary>
+    <Test()> Public Sub OperacionNuevaRechazaUnOrigenRepetido()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGOPERCN"), SimpleMnto)
+        Try
+            Dim ctrl As Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacion = Pantallas.Control(Of Cyrinex.Expertis.Application.ERP.Bodega.BdgCtrlOperacion)(form, "BdgCtrlOperacion1")
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "NewRow"))
+            Dim tipo As AdvSearch = Pantallas.Control(Of AdvSearch)(form, "AdvIDTipoOperacion")
+            tipo.Text = "B098PAN"
+            Pantallas.SinMensajes(Sub() Pantallas.Salir(tipo))
+            form.CurrentRow("Fecha") = New Date(2026, 3, 2, 10, 0, 0)
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(ctrl.GridOrigen, -1, "IDDeposito", "D093C"))
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Escribir(ctrl.GridOrigen, -1, "IDDeposito", "D093C"))
+            CollectionAssert.Contains(textos, "Ya hay un Origen con este Depósito, Artículo y Lote.")
+            Assert.AreEqual(1, CType(ctrl.GridOrigen.DataSource, DataTable).Rows.Count)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
