@@ -224,12 +224,13 @@ Partial Public Class BdgCtrlOperacion
           AddHandler mLote.RecordsDeleted, AddressOf UserDialogRecordsDeletedLineas
           mLote.ShowDialog()
           RemoveHandler mLote.RecordsDeleted, AddressOf UserDialogRecordsDeletedLineas
+          mLote.Dispose()
         Else
           SetCantidadBruto(GrdOperacionVinoMaterial)
           GrdOperacionVinoMaterial.Col = 0
           ' The picker opens only when the line has a non-zero gross quantity.
           If Nz(GrdOperacionVinoMaterial.GetValue("CantidadBruto"), 0) <> 0 Then
-            If GrdOperacionVinoMaterial.GetValue("Precinta") = True Then
+            If GrdOperacionVinoMaterial.GetValue("Precinta") = True AndAlso mdtLotesVinoMaterial IsNot Nothing Then
               ' AcceptChanges on the copy drops rows marked Deleted, so the join never reads
               ' fields from a deleted row.
               Dim mdtLotes As DataTable = CType(GrdOperacionVinoMaterial.DataSource, DataTable).Copy()
