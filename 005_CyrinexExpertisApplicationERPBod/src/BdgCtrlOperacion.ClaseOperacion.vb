@@ -199,6 +199,7 @@ Partial Public Class BdgCtrlOperacion
                         AddHandler dialogo.RecordsDeleted, AddressOf UserDialogRecordsDeletedGlobal
                         dialogo.ShowDialog()
                         RemoveHandler dialogo.RecordsDeleted, AddressOf UserDialogRecordsDeletedGlobal
+                        dialogo.Dispose()
 
                     Else
                         Me.GrdOperacionMaterial.Col = 0
@@ -234,7 +235,7 @@ Partial Public Class BdgCtrlOperacion
 
             If Not IDVinoMaterial.Equals(System.Guid.Empty) Then
                 Dim filas As List(Of DataRow)
-                filas = (From row As DataRow In Me.mdtLotesVinoMaterial.AsEnumerable Where row.Field(Of System.Guid)(Me.FieldIDLineaMaterialLineas) = IDVinoMaterial Select row).ToList
+                filas = (From row As DataRow In Me.mdtLotesVinoMaterial.AsEnumerable Where row.RowState <> DataRowState.Deleted AndAlso row.Field(Of System.Guid)(Me.FieldIDLineaMaterialLineas) = IDVinoMaterial Select row).ToList
 
                 If Not filas Is Nothing AndAlso filas.Count > 0 Then
                     Return True
@@ -253,7 +254,7 @@ Partial Public Class BdgCtrlOperacion
 
             If Not IDOperacionMaterial.Equals(System.Guid.Empty) Then
                 Dim filas As List(Of DataRow)
-                filas = (From row As DataRow In Me.mdtLotesMaterial.AsEnumerable Where row.Field(Of System.Guid)(Me.FieldIDLineaMaterialGlobal) = IDOperacionMaterial Select row).ToList
+                filas = (From row As DataRow In Me.mdtLotesMaterial.AsEnumerable Where row.RowState <> DataRowState.Deleted AndAlso row.Field(Of System.Guid)(Me.FieldIDLineaMaterialGlobal) = IDOperacionMaterial Select row).ToList
 
                 If Not filas Is Nothing AndAlso filas.Count > 0 Then
                     Return True
