@@ -58,8 +58,9 @@ Public Class BdgDeposito
             Dim htParams As New Hashtable
             htParams("IDActivo") = Me.CurrentRow("IDActivo")
             ExpertisApp.OpenForm("CIActHora", Nothing, htParams, Nothing)
+        Else
+            ExpertisApp.OpenForm("CIActHora", Nothing, Nothing, Nothing)
         End If
-        ExpertisApp.OpenForm("CIActHora", Nothing, Nothing, Nothing)
     End Sub
 
     Private Sub AccionAnalisisPeriodoOT()
@@ -156,9 +157,14 @@ Public Class BdgDeposito
             End If
         End If
         BdgVinoOrigen1.SetIDVino(IDVinos, Nothing)
-        ' Concatenating with String.Empty turns a DBNull into an empty string.
-        BdgVinoOrigen1.IDDeposito = Me.CurrentRow("IDDeposito") & String.Empty
-        BdgVinoOrigen1.DescDeposito = Me.CurrentRow("DescDeposito") & String.Empty
+        If Me.CurrentRow Is Nothing Then
+            BdgVinoOrigen1.IDDeposito = String.Empty
+            BdgVinoOrigen1.DescDeposito = String.Empty
+        Else
+            ' Concatenating with String.Empty turns a DBNull into an empty string.
+            BdgVinoOrigen1.IDDeposito = Me.CurrentRow("IDDeposito") & String.Empty
+            BdgVinoOrigen1.DescDeposito = Me.CurrentRow("DescDeposito") & String.Empty
+        End If
     End Sub
 
     Private Sub TipoDeposito_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TipoDeposito.ValueChanged
