@@ -405,10 +405,10 @@ Partial Public Class BdgDgrmFinca
     End Sub
 
     Private Sub PaintPanel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PaintPanel.MouseUp
-        ' Zooming needs a recorded start point of the drag.
-        If mState = State.Zoom AndAlso Not initPoint.IsEmpty Then
+        ' Zooming needs a recorded start point of the drag and an area with width and height.
+        If mState = State.Zoom AndAlso Not initPoint.IsEmpty AndAlso e.X <> initPoint.X AndAlso e.Y <> initPoint.Y Then
             ' Área de la figura seleccionada en cliente
-            Dim r As New Rectangle(initPoint.X, initPoint.Y, e.X - initPoint.X, e.Y - initPoint.Y)
+            Dim r As New Rectangle(Math.Min(initPoint.X, e.X), Math.Min(initPoint.Y, e.Y), Math.Abs(e.X - initPoint.X), Math.Abs(e.Y - initPoint.Y))
             Dim ftx, fty As Single
             Dim fx1 As Single
             Dim pt As Point
@@ -505,7 +505,10 @@ Partial Public Class BdgDgrmFinca
             PaintInitPoint = ptf
 
             ' Graficar
-            g.DrawPath(New Pen(Color.Lime), PaintGp)
+            Using lapiz As New Pen(Color.Lime)
+                g.DrawPath(lapiz, PaintGp)
+            End Using
+            g.Dispose()
         End If
     End Sub
 
