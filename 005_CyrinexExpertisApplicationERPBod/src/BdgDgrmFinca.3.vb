@@ -239,9 +239,9 @@ Partial Public Class BdgDgrmFinca
 
         Dim valueRange As Double = MaxValue - MinValue
         Dim actualRange As Double = Value - MinValue
-        ' Only values above MinValue are interpolated. A value at or below the minimum ends the
-        ' function without a Return, so the default Color comes back, the same as an uncoloured
-        ' plot.
+        If actualRange > valueRange Then actualRange = valueRange
+        ' Only values above MinValue are interpolated. A value at or below the minimum gets
+        ' MinColor, and a value above the maximum gets MaxColor.
         If actualRange > 0 Then
             Return Color.FromArgb(255, _
                 minRed + (((maxRed - minRed) / valueRange) * actualRange), _
@@ -249,6 +249,7 @@ Partial Public Class BdgDgrmFinca
                 minBlue + (((maxBlue - minBlue) / valueRange) * actualRange) _
             )
         End If
+        Return Color.FromArgb(255, minRed, minGreen, minBlue)
     End Function
 #End Region
 
@@ -382,28 +383,31 @@ Partial Public Class BdgDgrmFinca
     ''' </summary>
     Private Function GetFilter() As Filter
         Dim ChecksFilter As New Filter
-        Dim NullsFilter As New Filter(FilterUnionOperator.Or)
 
 
         For Each node As TreeNode In CualidadesTvw.Nodes
             Dim tg As CualidadFinca = CType(node.Tag, CualidadFinca)
             Dim nullchild As Boolean = False
+            Dim NodeChecks As New Filter
             For Each child As TreeNode In node.Nodes
                 If Not child.Checked Then
-                    ChecksFilter.Add(New FilterItem(tg.Campo, FilterOperator.NotEqual, child.Tag))
+                    NodeChecks.Add(New FilterItem(tg.Campo, FilterOperator.NotEqual, child.Tag))
                     nullchild = True
                 End If
             Next
             ' Any characteristic with an unticked value also adds an IS NULL test. Because that
-            ' test is joined to the exclusions with Or, rows with a null in that field still pass.
+            ' test is joined to that characteristic's exclusions with Or, rows with a null in that
+            ' field still pass that characteristic.
             If nullchild Then
+                Dim NullsFilter As New Filter(FilterUnionOperator.Or)
+                NullsFilter.Add(NodeChecks)
                 NullsFilter.Add(New IsNullFilterItem(tg.Campo))
+                ChecksFilter.Add(NullsFilter)
             End If
         Next
 
-        Dim FiltroFinal As New Filter(FilterUnionOperator.Or)
+        Dim FiltroFinal As New Filter
         FiltroFinal.Add(ChecksFilter)
-        FiltroFinal.Add(NullsFilter)
 
         Return FiltroFinal
     End Function

@@ -4,6 +4,8 @@ Imports Cyrinex.Expertis.Application.ERP.Bodega
 Partial Public Class BodegaMaestrosTests
 
     Private Shared ReadOnly DiagramaB005 As New Guid("00500000-0000-0000-0000-0000000000d9")
+    Private Shared ReadOnly DiagramaLecturaF2 As New Guid("00500000-0000-0000-0000-0000000000f2")
+    Private Shared ReadOnly DiagramaLecturaCerro As New Guid("00800000-0000-0000-0000-0000000000f1")
 
     Private Shared Function AbrirDiagramaFincas() As SimpleMnto
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDGRMFINCA"), SimpleMnto)
@@ -46,6 +48,38 @@ Partial Public Class BodegaMaestrosTests
             Assert.IsTrue(color("00500000-0000-0000-0000-0000000000f2").IsEmpty)
         Finally
             Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>A reading above the variable's range takes its top colour (red), one below it its bottom colour (green).</summary>
+    <Test()> Public Sub DgrmFincaColoreaFueraDelIntervaloConSusExtremos()
+        Dim bv As New BdgFincaVariable
+        Dim lecturas As New Filter
+        lecturas.Add(New StringFilterItem("IDVariable", "B005GRD"))
+        lecturas.Add(New DateFilterItem("Fecha", #9/8/2026#))
+        ' La Loma's plot reads 15 and the Cerro 9 on 8 September.
+        Dim dt As DataTable = bv.AddNewForm()
+        dt.Rows.Add(dt.NewRow())
+        For Each r As DataRow In dt.Rows
+            Dim alta As Boolean = (r Is dt.Rows(0))
+            r("IDFinca") = If(alta, DiagramaLecturaF2, DiagramaLecturaCerro)
+            r("IDVariable") = "B005GRD"
+            r("Fecha") = #9/8/2026#
+            r("Valor") = If(alta, "15", "9")
+            r("ValorNumerico") = If(alta, 15, 9)
+        Next
+        bv.Update(dt)
+        Dim form As SimpleMnto = AbrirDiagramaFincas()
+        Try
+            Pantallas.Control(Of AdvSearch)(form, "AdvVariable").Text = "B005GRD"
+            Pantallas.Control(Of CalendarBox)(form, "cbxFecha").Value = #9/10/2026#
+            Application.DoEvents()
+            Dim color = Function(clave As String) Pantallas.Campo(Of System.Drawing.Color)(Figuras(form).First(Function(s) s.Key = clave), "BackColor")
+            Assert.AreEqual(System.Drawing.Color.FromArgb(255, 255, 0, 0).ToArgb(), color("00500000-0000-0000-0000-0000000000f2").ToArgb())
+            Assert.AreEqual(System.Drawing.Color.FromArgb(255, 0, 128, 0).ToArgb(), color("00800000-0000-0000-0000-0000000000f1").ToArgb())
+        Finally
+            Pantallas.Cerrar()
+            bv.Delete(bv.Filter(lecturas))
         End Try
     End Sub
 
