@@ -82,12 +82,14 @@ Partial Public Class BdgDgrmFinca
       flt.Add(New IsNullFilterItem("IDFincaPadre", True))
 
       unFlt = New Filter(FilterUnionOperator.Or)
-      For Each shp In grf.Shapes
-        ' Unlike the area totals, hidden shapes are included here as long as they have a key.
-        If Len(shp.Key) Then
-          unFlt.Add(New GuidFilterItem("IDFinca", shp.Key))
-        End If
-      Next
+      If Not grf Is Nothing Then
+        For Each shp In grf.Shapes
+          ' Unlike the area totals, hidden shapes are included here as long as they have a key.
+          If Len(shp.Key) Then
+            unFlt.Add(New GuidFilterItem("IDFinca", shp.Key))
+          End If
+        Next
+      End If
 
       Dim rows As DataRow() = dtTrataFinca.Select(flt.Compose(New AdoFilterComposer))
       ' If no row lacks a parent, the parent condition is dropped, so the tree is built from the
@@ -151,7 +153,7 @@ Partial Public Class BdgDgrmFinca
     Dim bContiene As Boolean = False
     For Each Nodo As TreeNode In ArbolTrw.Nodes
       If Not bContiene Then
-        If Nodo.Nodes.Count > 0 Then
+        If Nodo.Nodes.Count > 0 OrElse Nodo.Checked Then
           If Nodo.Checked Then
             bContiene = True
           Else
@@ -343,14 +345,14 @@ Partial Public Class BdgDgrmFinca
     Select Case e.Column.Key
       Case "Cantidad"
         ' This only warns. The edited quantity is kept and still counts toward the percentages.
-        If GridTratamientos.Value("Cantidad") > GridTratamientos.Value("Superficie") Then
+        If Nz(GridTratamientos.Value("Cantidad"), 0) > Nz(GridTratamientos.Value("Superficie"), 0) Then
           ExpertisApp.GenerateMessage("La cantidad ha sobrepasado la superficie.", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
         dtGrid = CType(GridTratamientos.DataSource, DataTable)
         If dtGrid.Rows.Count > 0 Then
 
-          Dim sum As Double = dtGrid.Compute("SUM (Cantidad)", Nothing)
+          Dim sum As Double = Nz(dtGrid.Compute("SUM (Cantidad)", Nothing), 0)
           If sum > 0 Then
 
             For Each dr As DataRow In dtGrid.Rows
@@ -369,7 +371,7 @@ Partial Public Class BdgDgrmFinca
   Private Function calcularPorcentaje(ByVal dtGrid As DataTable) As DataTable
     If dtGrid.Rows.Count > 0 Then
 
-      Dim sum As Double = dtGrid.Compute("SUM (Cantidad)", Nothing)
+      Dim sum As Double = Nz(dtGrid.Compute("SUM (Cantidad)", Nothing), 0)
       If sum > 0 Then
         For Each dr As DataRow In dtGrid.Rows
           dr("Porcentaje") = xRound((Nz(dr("Cantidad"), 0) / sum) * 100, 2)
