@@ -101,6 +101,9 @@ Public Class BdgDgrmNave : Inherits Expertis.Engine.UI.SimpleMnto
             dtDepositos = Me.mDepositosNave.Data
         End If
 
+        For iCtl As Integer = Me.PaintPanel.Controls.Count - 1 To 0 Step -1
+            Me.PaintPanel.Controls(iCtl).Dispose()
+        Next
         Me.PaintPanel.Controls.Clear()
         For Each odwPosDep As DataRow In dtDepositos.Rows
             'Creamos el objecto DepBarrica o deposito y lo pintamos 
@@ -444,6 +447,7 @@ Public Class BdgDgrmNave : Inherits Expertis.Engine.UI.SimpleMnto
     Private Sub SetCurrentImage()
         ' Clearing first keeps the previous building's image from staying on screen when the new
         ' record has none.
+        If Not Me.CurrentImage Is Nothing Then Me.CurrentImage.Dispose()
         Me.CurrentImage = Nothing
         If CurrentRow Is Nothing Then Return
         If CurrentRow.IsNull("Imagen") Then Return
