@@ -38,10 +38,9 @@ Public Class BdgDiagramaDeposito
 #Region "Variables privadas para necesidades de datos"
 
   ''' <summary>
-  ''' This field is Shared, so every open instance of the form reads and overwrites the same field,
-  ''' and the last one to load wins.
+  ''' Each open instance of the form keeps its own wine data.
   ''' </summary>
-  Private Shared mVinos As NeededData
+  Private mVinos As NeededData
   Private mColores As NeededData
 
 #End Region
