@@ -169,7 +169,7 @@ Partial Public Class BdgEntrada
         ' Len returns an Integer here, so And works bitwise: True (-1) And a length keeps that
         ' length, while False (0) gives 0. The lookup therefore runs only when both harvest and
         ' booklet are non-empty. The Pk refresh below runs either way.
-        If Len(FwiVendimia.Text) > 0 And Len(fwiNCartilla.Text) Then
+        If Len(FwiVendimia.Text) > 0 And Len(fwiNCartilla.Text) AndAlso IsNumeric(FwiVendimia.Text) Then
             Cartillista(fwiNCartilla.Text, FwiVendimia.Text)
         End If
         Call RefreshVendimiaOnPk()
@@ -408,13 +408,11 @@ Partial Public Class BdgEntrada
         CheckConstatus = CheckForInternetConnection(e.Argument)
         If Not CheckConstatus Then
             If MBlnStatusConnection Then
-                PicStatusConnection.Image = ImgStatusConnection.Images(1) 'Red
                 MBlnStatusConnection = False
                 e.Result = "Se ha perdido la conexión con la dirección: " & e.Argument
             End If
         Else
             If Not MBlnStatusConnection Then
-                PicStatusConnection.Image = ImgStatusConnection.Images(0) 'Green
                 MBlnStatusConnection = True
                 e.Result = "Hay conexión con la dirección: " & e.Argument
             Else
@@ -424,6 +422,11 @@ Partial Public Class BdgEntrada
     End Sub
 
     Private Sub BgWorkStatus_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BgWorkStatus.RunWorkerCompleted
+        If MBlnStatusConnection Then
+            PicStatusConnection.Image = ImgStatusConnection.Images(0) 'Green
+        Else
+            PicStatusConnection.Image = ImgStatusConnection.Images(1) 'Red
+        End If
        ToolStatus.SetToolTip(PicStatusConnection, e.Result)
     End Sub
 
