@@ -383,6 +383,7 @@ Partial Public Class BdgEntrada
         Try
             MBdgCartillistaVendimia.Update(MdttCartillistaVendimia)
         Catch ex As Exception
+            Throw
         End Try
 
         Me.RecordsState = Expertis.Engine.UI.RecordsState.Changed
