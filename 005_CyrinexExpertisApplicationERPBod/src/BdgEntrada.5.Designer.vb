@@ -657,7 +657,7 @@ Partial Public Class BdgEntrada
         Me.lblGrado.Name = "lblGrado"
         Me.lblGrado.Size = New System.Drawing.Size(42, 13)
         Me.lblGrado.TabIndex = 103
-        Me.lblGrado.Tag = "IdRec=5235;"
+        Me.lblGrado.Tag = ""
         Me.lblGrado.Text = "Grado"
         '
         'btnTara
@@ -995,7 +995,7 @@ Partial Public Class BdgEntrada
         Me.LblFwiIdBodega.Name = "LblFwiIdBodega"
         Me.LblFwiIdBodega.Size = New System.Drawing.Size(50, 13)
         Me.LblFwiIdBodega.TabIndex = 93
-        Me.LblFwiIdBodega.Tag = "IdRec=12490;"
+        Me.LblFwiIdBodega.Tag = ""
         Me.LblFwiIdBodega.Text = "Bodega"
         '
         'LblFwiEnvase
