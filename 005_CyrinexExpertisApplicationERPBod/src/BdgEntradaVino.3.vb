@@ -313,7 +313,7 @@ Partial Public Class BdgEntradaVino
         Dim varValue As Object = Me.GridDepositos.GetValue("Cantidad")
         ' The row is accepted only when Cantidad is not null and greater than zero; null, zero
         ' or negative cancels it.
-        e.Cancel = IIf(Not IsDBNull(varValue) AndAlso Not varValue <= 0, False, True)
+        If Not e.Cancel Then e.Cancel = IIf(Not IsDBNull(varValue) AndAlso Not varValue <= 0, False, True)
 
     End Sub
 
