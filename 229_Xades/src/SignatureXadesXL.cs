@@ -135,7 +135,7 @@ namespace Xades
                     xmlValue.InnerText = Convert.ToBase64String(crl.GetEncoded());
                     xmlCRLValues.AppendChild(xmlValue);
                 }
-                xmlRevocationValues.AppendChild(xmlCRLValues);
+                xmlRevocationValues.PrependChild(xmlCRLValues);
             }
             nodoElement.AppendChild(xmlRevocationValues);
         }
