@@ -192,17 +192,18 @@ namespace Xades
 			Stream output = webReq.GetRequestStream();
 			output.Write(req, 0, req.Length);
 		    output.Close();
-			Stream input = webReq.GetResponse().GetResponseStream();
-		    
 		    //and read the response ...
 		    MemoryStream memStream = new MemoryStream();
-		    byte[] buffer = new byte[1024];
-		    int readLength = input.Read(buffer,0,buffer.Length);
-		    while (readLength > 0)
-		    {
-		    	memStream.Write(buffer,0,readLength);
-		    	readLength = input.Read(buffer,0,buffer.Length);
-		    }
+			using (Stream input = webReq.GetResponse().GetResponseStream())
+			{
+			    byte[] buffer = new byte[1024];
+			    int readLength = input.Read(buffer,0,buffer.Length);
+			    while (readLength > 0)
+			    {
+			    	memStream.Write(buffer,0,readLength);
+			    	readLength = input.Read(buffer,0,buffer.Length);
+			    }
+			}
 		    
 		    //...and create the OCSP answer.
 		    BcOcsp.OcspResp ocspResponse = new BcOcsp.OcspResp(memStream.ToArray());
