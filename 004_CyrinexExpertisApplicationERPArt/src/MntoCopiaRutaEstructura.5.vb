@@ -86,6 +86,7 @@ Partial Public Class MntoCopiaRutaEstructura
                                     objProduccion.IDUDInterna = CType(GridRutas.GetValue("IDUDProduccion"), String)
 
                                     objProduccion.ShowDialog()
+                                    objProduccion.Dispose()
                             End Select
 
                         Case "FrmUtillaje"
@@ -113,6 +114,7 @@ Partial Public Class MntoCopiaRutaEstructura
                             objParametros.IDOperacion = CType(GridRutas.GetValue("IdOperacion"), String)
                             objParametros.SoloLectura = Length(CurrentRow("IDTipoRuta")) > 0
                             objParametros.ShowDialog()
+                            objParametros.Dispose()
 
                         Case "AbrirDocumento"
                             ' A document opens only when the row has a specification document
