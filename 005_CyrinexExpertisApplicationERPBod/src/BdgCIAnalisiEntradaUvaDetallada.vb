@@ -374,17 +374,7 @@ Public Class BdgCIAnalisiEntradaUvaDetallada
                     ' DeclaradoTinta.
                     txtTotalNeto.Value = Grid.GetTotal(Grid.Columns("Neto"), Janus.Windows.GridEX.AggregateFunction.Sum)
 
-                Case enumDetalleEntradaUva.PartesCartillista
-                    Dim iDeclaradoBlanca As Double
-                    Dim iDeclaradoTinta As Double
-
-                    iDeclaradoBlanca = CType(Grid.GetTotal(Grid.Columns("DeclaradoBlanca"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
-                    iDeclaradoTinta = CType(Grid.GetTotal(Grid.Columns("DeclaradoTinta"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
-                    txtTotalNeto.Value = iDeclaradoBlanca + iDeclaradoTinta
-                    fwiDeclaradoBlanca.Value = iDeclaradoBlanca
-                    fwiDeclaradoTinta.Value = iDeclaradoTinta
-
-                Case enumDetalleEntradaUva.DeclaradoEnFinca
+                Case enumDetalleEntradaUva.PartesCartillista, enumDetalleEntradaUva.DeclaradoEnFinca
                     Dim iDeclaradoBlanca As Double
                     Dim iDeclaradoTinta As Double
 
