@@ -30,11 +30,7 @@ Partial Public Class MntoAlquiler
                         ' The grid may be bound to a DataView or directly to a DataTable.
                         ' Either way the row is taken from the data row bound to the current
                         ' grid row.
-                        If TypeOf .DataSource Is DataView Then
-                            row = CType(.GetRow().DataRow, DataRowView).Row
-                        Else
-                            row = CType(.GetRow().DataRow, DataRowView).Row
-                        End If
+                        row = CType(.GetRow().DataRow, DataRowView).Row
                         With New FrmGeneraVencimientos
                             ' Passes both the material row and the form's current record, so
                             ' the schedule is generated for the rental class.
