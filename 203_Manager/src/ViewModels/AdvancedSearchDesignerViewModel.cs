@@ -122,9 +122,7 @@ namespace Manager.ViewModels
             // For example "select t.* from t left outer join u on t.a = u.b" gives "t.*", "t ",
             // "u", "t.a = u.b". The keywords are matched in lower case only, which is why the text
             // is lowered first.
-            string[] splitString = new string[] { SELECT, FROM, LEFTOUTERJOIN, ON };
-            var splittedStatement = sqlStatement.ToLower().Split(splitString, StringSplitOptions.None);
-            splittedStatement = splittedStatement.Skip(splittedStatement[0].Length == 0 ? 1 : 0).ToArray();
+            var splittedStatement = SplitStatement(sqlStatement, SELECT, FROM, LEFTOUTERJOIN, ON);
 
             // Fewer than two parts means there is no FROM clause, and null is returned.
             if (splittedStatement.Length < 2)
@@ -423,13 +421,10 @@ namespace Manager.ViewModels
             while (tablesToScan.Count() > 0)
             {
 
-                string[] splitString = new string[] { SELECT, FROM, LEFTOUTERJOIN };
-
                 if (auxSqlStatement == null)
                     auxSqlStatement = sqlStatement;
 
-                var finalString = auxSqlStatement.ToLower().Split(splitString, StringSplitOptions.None);
-                finalString = finalString.Skip(finalString[0].Length == 0 ? 1 : 0).ToArray();
+                var finalString = SplitStatement(auxSqlStatement, SELECT, FROM, LEFTOUTERJOIN);
 
                 if (finalString.Length < 2)
                 {
@@ -749,6 +744,16 @@ namespace Manager.ViewModels
         }
         
         /// <summary>
+        /// Cuts the lowered statement at the keywords. Only the empty text before a leading
+        /// "select " is dropped, so an empty column list is still parts[0].
+        /// </summary>
+        private static string[] SplitStatement(string sqlStatement, params string[] keywords)
+        {
+            var parts = sqlStatement.ToLower().Split(keywords, StringSplitOptions.None);
+            return parts.Skip(parts[0].Length == 0 ? 1 : 0).ToArray();
+        }
+
+        /// <summary>
         /// Everything but the keywords stays lower case. A main table is needed, or parts[1] is out
         /// of range; the column list may be empty. A segment holding " = " is a join condition and
         /// gets ON, and any other segment gets LEFT OUTER JOIN. The trailing space kept on each
@@ -757,9 +762,7 @@ namespace Manager.ViewModels
         /// </summary>
         private string BeautifySqlStatement(string sqlStatement) //Capitalize reserved words
         {
-            string[] splitString = new string[] { SELECT, FROM, LEFTOUTERJOIN, ON };
-            var parts = sqlStatement.ToLower().Split(splitString, StringSplitOptions.None);
-            parts = parts.Skip(parts[0].Length == 0 ? 1 : 0).ToArray();
+            var parts = SplitStatement(sqlStatement, SELECT, FROM, LEFTOUTERJOIN, ON);
 
             string newStatement = SELECT.ToUpper() + parts[0] + FROM.ToUpper() + parts[1];
 
