@@ -643,20 +643,7 @@ namespace Cyrinex.Expertis.Engine.DAL
         {
             if (data != null)
             {
-                AdminData.BeginTx();
-                try
-                {
-                    foreach (DataTable dt in data.Tables)
-                    {
-                        AdminData.SetData(dt, resync);
-                    }
-                    AdminData.CommitTx();
-                }
-                catch
-                {
-                    AdminData.RollBackTx();
-                    throw;
-                }
+                AdminData.SetDataInTx(data.Tables, resync);
 
                 if (data.Tables.Count > 0)
                 {
@@ -901,6 +888,28 @@ namespace Cyrinex.Expertis.Engine.DAL
         }
         
         /// <summary>
+        /// Saves the tables in one transaction, rolled back when any of them fails.
+        /// </summary>
+        [Obsolete(setDataObsoleteMessage)]
+        private static void SetDataInTx(System.Collections.IEnumerable tables, bool resync)
+        {
+            AdminData.BeginTx();
+            try
+            {
+                foreach (DataTable dt in tables)
+                {
+                    AdminData.SetData(dt, resync);
+                }
+                AdminData.CommitTx();
+            }
+            catch
+            {
+                AdminData.RollBackTx();
+                throw;
+            }
+        }
+
+        /// <summary>
         /// Actualiza un array de datatabbles.
         /// </summary>
         /// <param name="data">Array de datatables origen</param>
@@ -909,20 +918,7 @@ namespace Cyrinex.Expertis.Engine.DAL
         {
             if (data != null)
             {
-                AdminData.BeginTx();
-                try
-                {
-                    foreach (DataTable dt in data)
-                    {
-                        AdminData.SetData(dt, resync);
-                    }
-                    AdminData.CommitTx();
-                }
-                catch
-                {
-                    AdminData.RollBackTx();
-                    throw;
-                }
+                AdminData.SetDataInTx(data, resync);
                 if (data.Length > 0)
                 {
                     return data[0];
@@ -941,20 +937,7 @@ namespace Cyrinex.Expertis.Engine.DAL
         {
             if (data != null)
             {
-                AdminData.BeginTx();
-                try
-                {
-                    foreach (DataTable dt in data)
-                    {
-                        AdminData.SetData(dt, false);
-                    }
-                    AdminData.CommitTx();
-                }
-                catch
-                {
-                    AdminData.RollBackTx();
-                    throw;
-                }
+                AdminData.SetDataInTx(data, false);
                 if (data.Length > 0)
                 {
                     return (DataTable)data[0];
