@@ -103,10 +103,13 @@ Partial Public Class MntoCopiaRutaEstructura
         End If
     End Sub
 
-    Private Sub AccionesGridRutasAlta()
+    ''' <summary>
+    ''' Gives Nothing when no route operation is selected.
+    ''' </summary>
+    Private Function RutaOpSeleccionada() As DataTable
 
         Dim _dtvalues As DataTable = CType(Me.GridRutas.DataSource, DataTable)
-        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Exit Sub
+        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Return Nothing
 
         ' Clone copies the schema without rows. The document action then receives a one-row table
         ' holding just the selected route operation, with the same columns as the grid.
@@ -114,8 +117,16 @@ Partial Public Class MntoCopiaRutaEstructura
         Dim _idvalue As Integer = Me.GridRutas.GetValue("IDRutaOp")
         ' IDRutaOp is an Integer, so the filter text is numeric, e.g. "IDRutaOp = 15".
         Dim _droption() As DataRow = _dtvalues.Select("IDRutaOp = " & _idvalue)
-        If _droption.Length = 0 Then Exit Sub
+        If _droption.Length = 0 Then Return Nothing
         _dtClon.Rows.Add(_droption(0).ItemArray)
+        Return _dtClon
+
+    End Function
+
+    Private Sub AccionesGridRutasAlta()
+
+        Dim _dtClon As DataTable = RutaOpSeleccionada()
+        If _dtClon Is Nothing Then Exit Sub
 
         Dim oObject As New ERP.GlobalActions.ClsAltaDocumentosGD
         oObject.AltaDocumentos(Me.GridRutas.EntityName, _dtClon)
@@ -124,14 +135,8 @@ Partial Public Class MntoCopiaRutaEstructura
 
     Private Sub AccionesGridRutasRelacionados()
 
-        Dim _dtvalues As DataTable = CType(Me.GridRutas.DataSource, DataTable)
-        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Exit Sub
-
-        Dim _dtClon As DataTable = _dtvalues.Clone
-        Dim _idvalue As Integer = Me.GridRutas.GetValue("IDRutaOp")
-        Dim _droption() As DataRow = _dtvalues.Select("IDRutaOp = " & _idvalue)
-        If _droption.Length = 0 Then Exit Sub
-        _dtClon.Rows.Add(_droption(0).ItemArray)
+        Dim _dtClon As DataTable = RutaOpSeleccionada()
+        If _dtClon Is Nothing Then Exit Sub
 
         Dim oObject As New ERP.GlobalActions.clsDocusRelacionadosGD
         oObject.DocumentosRelacionados(Me.GridRutas.EntityName, _dtClon)
@@ -140,14 +145,8 @@ Partial Public Class MntoCopiaRutaEstructura
 
     Private Sub AccionesGridRutasVincular()
 
-        Dim _dtvalues As DataTable = CType(Me.GridRutas.DataSource, DataTable)
-        If _dtvalues Is Nothing OrElse Me.GridRutas.CurrentRow Is Nothing Then Exit Sub
-
-        Dim _dtClon As DataTable = _dtvalues.Clone
-        Dim _idvalue As Integer = Me.GridRutas.GetValue("IDRutaOp")
-        Dim _droption() As DataRow = _dtvalues.Select("IDRutaOp = " & _idvalue)
-        If _droption.Length = 0 Then Exit Sub
-        _dtClon.Rows.Add(_droption(0).ItemArray)
+        Dim _dtClon As DataTable = RutaOpSeleccionada()
+        If _dtClon Is Nothing Then Exit Sub
 
         Dim oObject As New ERP.GlobalActions.clsVinculaDocumentoGD
         oObject.VinculaDocumentos(Me.GridRutas.EntityName, _dtClon)
