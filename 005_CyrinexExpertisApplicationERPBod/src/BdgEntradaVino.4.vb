@@ -49,15 +49,15 @@ Partial Public Class BdgEntradaVino
                         lblInfo.Text = strToolTip
 
                         ' If the label would pass the grid's right edge, it is shifted left by the
-                        ' overflow. Example: X 400, label 185, grid 500 gives an overflow of 85,
-                        ' so left = 400 + column width - 85.
-                        If e.X + lblInfo.Width > GridAnalisis.Width Then
-                            leftLabel = e.X + column.Width - (e.X + lblInfo.Width - GridAnalisis.Width)
+                        ' overflow. Example: X 400, column 15, label 185, grid 500 gives an overflow of 100,
+                        ' so left = 400 + 15 - 100.
+                        If e.X + column.Width + lblInfo.Width > GridAnalisis.Width Then
+                            leftLabel = e.X + column.Width - (e.X + column.Width + lblInfo.Width - GridAnalisis.Width)
                         Else
                             leftLabel = e.X + column.Width
                         End If
                         If GridAnalisis.RootTable.RowHeight = -1 _
-                            Then heightRow = GridAnalisis.RootTable.RowHeaderWidth
+                            Then heightRow = GridAnalisis.RootTable.RowHeaderWidth Else heightRow = GridAnalisis.RootTable.RowHeight
                         ' The label is placed one row below the clicked row, plus a 10 px margin.
                         ' Example: row 2 with height 20 gives Top + 70.
                         topLabel = GridAnalisis.Top + ((rowPosition + 1) * heightRow) + 10
