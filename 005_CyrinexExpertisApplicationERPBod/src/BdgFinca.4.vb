@@ -188,7 +188,7 @@ Partial Public Class BdgFinca
             mdblTotalFactC = Engine.Global.Nz(advIDObraCampaña.SelectedRow()("ImpFactA"), 0)
 
             'Ahora se calculan los presupuestos acumulados de los padres
-            CalcularPresupAcumObra(lngIDObraCampaña)
+            CalcularPresupAcumObraCampaña(lngIDObraCampaña)
         Else
             mdblTotalPrevC = 0
             mdblTotalPrevVentaC = 0
@@ -230,6 +230,22 @@ Partial Public Class BdgFinca
                 CalcularPresupAcumObra(rwObra("IDObra"))
             Next
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Same walk as CalcularPresupAcumObra, but adds into the campaign-project totals.
+    ''' </summary>
+    Private Sub CalcularPresupAcumObraCampaña(lngIDObra As Integer)
+        Dim tbObras As DataTable = New Business.Obra.ObraCabecera().Filter(New StringFilterItem("IDObraPadre", FilterOperator.Equal, lngIDObra), Nothing, Nothing)
+
+        For Each rwObra As DataRow In tbObras.Rows
+            mdblTotalPrevC += rwObra("ImpPrevA")
+            mdblTotalPrevVentaC += rwObra("ImpPrevVentaA")
+            mdblTotalRealC += rwObra("ImpRealA")
+            mdblTotalFactC += rwObra("ImpFactA")
+
+            CalcularPresupAcumObraCampaña(rwObra("IDObra"))
+        Next
     End Sub
 
 #End Region
@@ -388,6 +404,10 @@ Partial Public Class BdgFinca
 #Region " Methods "
 
     Private Sub CargarDatosObra()
+        If advIDObra1.SelectedRow() Is Nothing Then
+            ulbDescTipoObra.Text = ""
+            Exit Sub
+        End If
         Dim dttObraTipo As DataTable = New Business.Obra.ObraTipo().SelOnPrimaryKey(advIDObra1.SelectedRow()("IdTipoOBra"))
 
         ' A missing project type leaves the label empty.
@@ -399,6 +419,10 @@ Partial Public Class BdgFinca
     End Sub
 
     Private Sub CargarDatosObraCampaña()
+        If advIDObraCampaña.SelectedRow() Is Nothing Then
+            ulbDescTipoObra1.Text = ""
+            Exit Sub
+        End If
         Dim dttObraTipo As DataTable = New Business.Obra.ObraTipo().SelOnPrimaryKey(advIDObraCampaña.SelectedRow()("IdTipoOBra"))
 
         If Not dttObraTipo Is Nothing AndAlso dttObraTipo.Rows.Count > 0 Then
