@@ -417,7 +417,7 @@ Partial Public Class BdgFincaAnalisis
         For Each dr In dt.Rows
             ' Same range as the day columns D1 to D31.
             For i As Integer = 2 To 32
-                dr(i) = Nothing
+                dr(i) = DBNull.Value
             Next
         Next
     End Sub
@@ -443,7 +443,7 @@ Partial Public Class BdgFincaAnalisis
             For Each dr In dt.Rows
                 ' Same range as the day columns D1 to D31.
                 For i As Integer = 2 To 32
-                    dr(i) = Nothing
+                    dr(i) = DBNull.Value
                 Next
             Next
         End If
@@ -516,6 +516,8 @@ Partial Public Class BdgFincaAnalisis
             idAnalisis = AnalisisCmb.Value & String.Empty
             If Len(idAnalisis) = 0 Then
                 Engine.UI.ExpertisApp.GenerateMessage("El análisis es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ElseIf Me.FechaAnalisisCmb.Value Is Nothing OrElse IsDBNull(Me.FechaAnalisisCmb.Value) Then
+                Engine.UI.ExpertisApp.GenerateMessage("La fecha es obligatoria.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 'Obtener un nuevo nombre de análisis utilizando el contador
                 Dim cntr As DefaultCounter = ExpertisApp.ExecuteTask(Of String, DefaultCounter) _

@@ -36,6 +36,21 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>Vineyard F008-1's readings queried, a vineyard code that does not exist typed in clears the day cells.</summary>
+    <Test()> Public Sub FincaAnalisisFincaInexistenteLimpiaLosDias()
+        Dim form As CIMnto = AbrirFincaAnalisisConVariable("AZUC116")
+        Try
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "Year").Value = 2026
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "ExecuteQuery"))
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Control(Of AdvSearch)(form, "Finca").Text = "F999-9")
+            Assert.AreEqual("El código de la finca no existe.", textos(0))
+            Dim rejilla As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Assert.IsTrue(IsDBNull(rejilla.Select("i = 9")(0)("D8")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
 End Class
 
 Partial Public Class BodegaMaestrosTests
