@@ -224,9 +224,9 @@ Partial Public Class BdgObraFinca
             .SecondaryDataFields = New String() {"IDObra"}
             .RelationMode = RelationMode.Multiple
             If mblnAplicarMultinivel = True Then
-                .ViewName = "vFrmBdgObraTrabajos"
-            Else
                 .ViewName = "vFrmBdgObraTrabajosMultinivel"
+            Else
+                .ViewName = "vFrmBdgObraTrabajos"
             End If
             Me.GridTrabajos.ViewName = .ViewName
             ' Only the jobs item sets an UpdateOrder. The other items keep their default.
