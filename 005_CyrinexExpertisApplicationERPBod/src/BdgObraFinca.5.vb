@@ -157,9 +157,11 @@ Partial Public Class BdgObraFinca
             Case "Control"
                 blnCheckedControl = rbtNivelControl.Checked Or rbtMultinivelControl.Checked
                 '// Obra / trabajos
-                rbtPorNivelTrabajos.Checked = blnCheckedControl
-                ' On the works tab both control modes, per level and multilevel, map onto the
-                ' per-level option.
+                rbtPorNivelTrabajos.Checked = rbtNivelControl.Checked
+                ' On the works tab each control mode, per level and multilevel, maps onto its
+                ' matching option.
+                rbtPorTrabajosObra.Checked = Not blnCheckedControl
+                rbtPorMultinivelTrabajos.Checked = rbtMultinivelControl.Checked
                 rbtPorTrabajosObra.Checked = Not blnCheckedControl
 
                 '// Obra / previstos
