@@ -121,7 +121,7 @@ Partial Public Class BdgObraFinca
         If ExpertisApp.GenerateMessage("Se va a borrar el trabajo seleccionado. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Cursor = Cursors.WaitCursor
             ExpertisApp.ExecuteTask(Of Integer)(AddressOf Cyrinex.Expertis.Business.Obra.ObraTrabajo.BorrarTrabajo, drTrabajos("IDTrabajo"))
-            Cursor = Cursors.WaitCursor
+            Cursor = Cursors.Default
             ' The tree is rebuilt so the deleted work disappears from it.
             blnRefreshArbol = True
             RefreshObra(-1)
@@ -315,9 +315,8 @@ Partial Public Class BdgObraFinca
                 ' Entra aquí solo para los tabs que tienen un OBRAMATERIAL, 
                 ' para los demás se establece el sort en el hijo
                 blnSort = False
-                Select Case TabTrabajos.SelectedTab.Key
-                    Case "Materiales", "Mod", _
-                         "Centros"
+                Select Case True
+                    Case GridAux Is GridMaterialPrev, GridAux Is GridMODPrev, GridAux Is GridCentrosPrev
                         blnSort = True
                 End Select
 
@@ -331,9 +330,7 @@ Partial Public Class BdgObraFinca
                             ' With no Hijos, only the selected work's own lines are shown,
                             ' unlike the works grid, which then shows nothing.
                             If Length(drTrabajos("Hijos")) > 0 Then
-                                fFiltro.UnionOperator = FilterUnionOperator.Or
-                                fFiltro.Add(New NumberFilterItem("IDTrabajo", drTrabajos("IDTrabajo")))
-                                fFiltro.Add(New InListFilterItem("IDTrabajo", Split(drTrabajos("Hijos"), ","), FilterType.Numeric))
+                                fFiltro.Add(New InListFilterItem("IDTrabajo", Split(drTrabajos("IDTrabajo") & "," & drTrabajos("Hijos"), ","), FilterType.Numeric))
                             Else
                                 fFiltro.Add(New NumberFilterItem("IDTrabajo", drTrabajos("IDTrabajo")))
                             End If
