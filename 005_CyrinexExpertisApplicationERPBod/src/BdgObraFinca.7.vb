@@ -47,10 +47,10 @@ Partial Public Class BdgObraFinca
                         OrElse (.Value("TipoFacturacion") = BusinessEnum.enumomTipoFacturacion.Hitos_de_Facturacion) Then
                         Dim drLinea As DataRow
                         ' The grid may be bound to a DataView or straight to a DataTable. The
-                        ' line is taken from the underlying table at the grid's current row
-                        ' index in both cases.
+                        ' line is taken at the grid's current row index, through the view when
+                        ' there is one, or from the table otherwise.
                         If TypeOf .DataSource Is DataView Then
-                            drLinea = CType(.DataSource, DataView).Table.Rows(.Row)
+                            drLinea = CType(.DataSource, DataView)(.Row).Row
                         Else
                             drLinea = CType(.DataSource, DataTable).Rows(.Row)
                         End If
