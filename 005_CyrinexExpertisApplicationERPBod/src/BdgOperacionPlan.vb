@@ -162,8 +162,12 @@ Public Class BdgOperacionPlan
         ' The wait cursor covers only the process run, not the forms opened afterwards.
         Me.Cursor = Cursors.WaitCursor
         Dim be As New Engine.BE.DataEngine
-        Dim result As Business.Bodega.DataPrcPropuestaOperacionResultLog = CType(be.RunProcess(GetType(Business.Bodega.PrcPropuestaOperacion), param), Business.Bodega.DataPrcPropuestaOperacionResultLog)
-        Me.Cursor = Cursors.Default
+        Dim result As Business.Bodega.DataPrcPropuestaOperacionResultLog = Nothing
+        Try
+            result = CType(be.RunProcess(GetType(Business.Bodega.PrcPropuestaOperacion), param), Business.Bodega.DataPrcPropuestaOperacionResultLog)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
 
         If result IsNot Nothing Then
 
