@@ -73,8 +73,8 @@ Partial Public Class BdgOrigenVino
                 Me.tvwExplosionTraza.Visible = False
                 Me.tvwExplosionTraza.CollapseAll()
                 Me.tvwExplosionTraza.Visible = True
-                ' Nodes(0) assumes the tree holds at least one node.
-                Me.tvwExplosionTraza.TopNode = Me.tvwExplosionTraza.Nodes(0)
+                ' Nodes(0) is read only when the tree holds at least one node.
+                If Me.tvwExplosionTraza.Nodes.Count > 0 Then Me.tvwExplosionTraza.TopNode = Me.tvwExplosionTraza.Nodes(0)
         End Select
     End Sub
     Private Sub mnuExpandir_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles mnuExpandir.Click
@@ -104,7 +104,7 @@ Partial Public Class BdgOrigenVino
                             End If
                         End If
                         ' A result missing either part draws no node for that wine.
-                        If Not (exploTraza.ExplosionArbol Is Nothing OrElse exploTraza.ExplosionArbolDetalle Is Nothing) Then
+                        If Not (exploTraza Is Nothing OrElse exploTraza.ExplosionArbol Is Nothing OrElse exploTraza.ExplosionArbolDetalle Is Nothing) Then
                             PintarNodosArbolTrazabilidad(exploTraza.ExplosionArbol, exploTraza.ExplosionArbolDetalle, Nothing)
                         End If
                     Next i
@@ -114,7 +114,7 @@ Partial Public Class BdgOrigenVino
                 ' it already stands.
                 Me.tvwExplosionTraza.ExpandAll()
                 Me.tvwExplosionTraza.Visible = True
-                Me.tvwExplosionTraza.TopNode = Me.tvwExplosionTraza.Nodes(0)
+                If Me.tvwExplosionTraza.Nodes.Count > 0 Then Me.tvwExplosionTraza.TopNode = Me.tvwExplosionTraza.Nodes(0)
         End Select
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class BdgOrigenVino
     Private Sub mnuCosteElaboracion_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles mnuCosteElaboracion.Click
         If Not mIDVino.Equals(Guid.Empty) Then
             ' Preguntar Fecha, articulo a imputar y el coste unit.
-            Dim frmLanzarCoste As frmLanzarCosteVendimiaAgrup = New frmLanzarCosteVendimiaAgrup
+            Using frmLanzarCoste As frmLanzarCosteVendimiaAgrup = New frmLanzarCosteVendimiaAgrup
             With frmLanzarCoste
                 frmLanzarCoste.ShowDialog()
                 ' Nothing is recorded when the dialog is cancelled.
@@ -216,14 +216,16 @@ Partial Public Class BdgOrigenVino
 
                 End If
             End With
+            End Using
         End If
     End Sub
 
     Private Sub mnuHcoCosteElaboracion_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles mnuHcoCosteElaboracion.Click
         If Not mIDVino.Equals(Guid.Empty) Then
-            Dim frmHco As New frmCosteVendimiaHist
+            Using frmHco As New frmCosteVendimiaHist
             frmHco.IDVino = mIDVino
             frmHco.ShowDialog()
+            End Using
         End If
     End Sub
 
