@@ -114,7 +114,7 @@ Partial Public Class BdgOrigenVino
 
             Case 6
                 MyReturn.IndexImagen = 4
-                MyReturn.Texto = IDNodo & cS & DescNodo & Texto
+                MyReturn.Texto = IDNodo & cS & DescNodo
                 If Length(Lote) > 0 Then
                     MyReturn.Texto += " - Lote: " & Lote
                 End If
