@@ -69,7 +69,7 @@ Partial Public Class BdgOrigenVino
                 ' again on the next selection.
                 If Not lExplosion Is Nothing Then mlstExplosionArbol(Me.mIDVino) = lExplosion
             End If
-            If lExplosion.ExplosionArbol IsNot Nothing AndAlso lExplosion.ExplosionArbolDetalle IsNot Nothing Then
+            If lExplosion IsNot Nothing AndAlso lExplosion.ExplosionArbol IsNot Nothing AndAlso lExplosion.ExplosionArbolDetalle IsNot Nothing Then
                 PintarNodosArbolTrazabilidad(lExplosion.ExplosionArbol, lExplosion.ExplosionArbolDetalle, e.Node)
             End If
         End If
