@@ -278,6 +278,8 @@ Partial Public Class BdgOrigenVino
 
         End If
 
+        frmOrig.Dispose()
+
     End Sub
 
 #End Region
@@ -324,8 +326,8 @@ Partial Public Class BdgOrigenVino
         Dim sTexto As String
         Dim iCont As Integer
 
-        ' "Nivel 0" always exists. Further columns are added one at a time as deeper levels
-        ' appear, since depth grows by at most one between consecutive visible nodes.
+        ' "Nivel 0" always exists. Further columns are added as deeper levels appear, up to
+        ' each node's own level, so a start node below level one gets all the columns above it.
         iCont = 0
         Nodo = objNode
         If Nodo Is Nothing = False Then
@@ -333,10 +335,10 @@ Partial Public Class BdgOrigenVino
             ' Starts at the selected node and follows NextVisibleNode until the end or a
             ' root-level node. Collapsed branches are therefore left out.
             Do
-                If (Nodo.Level > iCont) Then
+                While (Nodo.Level > iCont)
                     iCont = iCont + 1
                     Salida.Columns.Add("Nivel " & iCont.ToString, GetType(String))
-                End If
+                End While
                 _varRow = Salida.NewRow
 
                 sTexto = ""
