@@ -305,6 +305,7 @@ Partial Public Class BdgParteTrabajoAgrup
                         ' ShowDialog is modal, so the handler is removed once the dialog closes,
                         ' and later dialogs never call it twice.
                         RemoveHandler opdg.RecordsDeleted, AddressOf Me.UserDialogRecordsDeleted
+                        opdg.Dispose()
                     Else
                         ' The stock lot picker opens only when the materials grid accepts new
                         ' rows.
