@@ -213,7 +213,7 @@ Partial Public Class BdgParteTrabajoAgrup
 
         ' Only a pending report (Estado 0) may be changed. Any other state leaves every mark
         ' as it is.
-        If Nz(Me.CurrentRow("Estado"), 0) <> 0 Then
+        If Nz(Me.CurrentRow("Estado"), 0) <> 0 OrElse Me.GridLineas.DataSource Is Nothing Then
             Exit Sub
         End If
 
