@@ -144,7 +144,7 @@ Public Class BdgTrazabilidadVinoAlbaranLote
         For j = 0 To oos.Length - 1
             oos(j).OrderChilds()
         Next
-        MaxLevelItems = oos(0).Organizar(0) + 1
+        If oos.Length > 0 Then MaxLevelItems = oos(0).Organizar(0) + 1
 
         SetScrollMin()
         Me.pnlPaint.Refresh()
