@@ -149,7 +149,7 @@ Public Class BdgTrazabillidadVino
 
     Private Sub BdgTrazabillidadVino_Navigated(ByVal sender As Object, ByVal e As NavigatedEventArgs) Handles MyBase.Navigated
         If Me.RecordsState <> RecordsState.Reading Then
-            Me.AutoScrollPosition = Point.Empty
+            pnlPaint.AutoScrollPosition = Point.Empty
             oos = New Nodo() {}
             SetOrigenVino()
 
@@ -269,7 +269,9 @@ Public Class BdgTrazabillidadVino
             oos(i).OrderChilds()
         Next
 
-        MaxLevelItems = oos(0).Organizar(0) + 1
+        If oos.Length > 0 Then
+            MaxLevelItems = oos(0).Organizar(0) + 1
+        End If
 
         ' This must run after Organizar, because it reads Nivel and MaxLevelItems.
         SetScrollMin()
