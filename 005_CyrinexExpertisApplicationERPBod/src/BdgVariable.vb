@@ -72,7 +72,10 @@ Public Class BdgVariable
         End If
 
         ' Pintamos el rectángulo
-        gfx.FillRectangle(New System.Drawing.Drawing2D.LinearGradientBrush(gfx.VisibleClipBounds, MinColor, MaxColor, Drawing2D.LinearGradientMode.Horizontal), gfx.ClipBounds)
+        Using GradientBrush As New System.Drawing.Drawing2D.LinearGradientBrush(gfx.VisibleClipBounds, MinColor, MaxColor, Drawing2D.LinearGradientMode.Horizontal)
+            gfx.FillRectangle(GradientBrush, gfx.ClipBounds)
+        End Using
+        gfx.Dispose()
 
         ' Los actualizamos
         Dim Blue As Integer = MinColor.B
@@ -125,13 +128,17 @@ Public Class BdgVariable
     ' Como leches no lo dibuja encima de la maldita brocha, se tiene que pintar la tapa por otro lado
     Private Sub ColorMinimoBtn_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ColorMinimoBtn.Paint
 
-        e.Graphics.DrawRectangle(New Pen(Settings.FlatBorderColor), 0, 0, ColorMinimoBtn.Width - 1, ColorMinimoBtn.Height - 1)
+        Using BorderPen As New Pen(Settings.FlatBorderColor)
+            e.Graphics.DrawRectangle(BorderPen, 0, 0, ColorMinimoBtn.Width - 1, ColorMinimoBtn.Height - 1)
+        End Using
 
     End Sub
 
     Private Sub ColorMaximoBtn_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ColorMaximoBtn.Paint
 
-        e.Graphics.DrawRectangle(New Pen(Settings.FlatBorderColor), 0, 0, ColorMaximoBtn.Width - 1, ColorMaximoBtn.Height - 1)
+        Using BorderPen As New Pen(Settings.FlatBorderColor)
+            e.Graphics.DrawRectangle(BorderPen, 0, 0, ColorMaximoBtn.Width - 1, ColorMaximoBtn.Height - 1)
+        End Using
 
     End Sub
 
