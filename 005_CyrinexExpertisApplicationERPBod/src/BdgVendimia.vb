@@ -23,6 +23,7 @@ Public Class BdgVendimia
             ' unchanged.
             Me.RetrieveData()
         End If
+        f.Dispose()
     End Sub
 
 
@@ -51,6 +52,7 @@ Public Class BdgVendimia
                         Dim f As New frmVendimiaVtos
                         f.FilterCriteria = New NumberFilterItem("Vendimia", FilterOperator.Equal, idVendimia)
                         f.ShowDialog()
+                        f.Dispose()
                     End If
                 End If
         End Select
