@@ -142,6 +142,9 @@ Partial Public Class BdgFinca
     End Sub
 
     Private Sub BdgFinca_RecordUpdating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.RecordUpdating
+        ' The working-farm check runs first, so a cancelled save writes no history.
+        e.Cancel = Not ValidarFincasTrabajo()
+        If e.Cancel Then Exit Sub
         ' Comprobamos si ha habido cambios en los registros de datos con respecto a la Historia.
         Dim vParametros As General.stComprobarCambiosHistorico
         vParametros = New General.stComprobarCambiosHistorico
@@ -164,9 +167,6 @@ Partial Public Class BdgFinca
                 CType(Me.grdClones.DataSource, DataTable))
             ExpertisApp.ExecuteTask(Of BdgFincaHistorico.stRegistroHistoricoFinca)(AddressOf BdgFincaHistorico.RegistroHistoricoFinca, RegistroFinca)
         End If
-        ' The history task above has already run by this point, even when this check cancels the
-        ' save.
-        e.Cancel = Not ValidarFincasTrabajo()
     End Sub
 
     Private Sub grdFincaSigpac_AdvSearchSetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.GridAdvSearchFilterEventArgs) Handles grdFincaSigpac.AdvSearchSetPredefinedFilter
@@ -226,7 +226,7 @@ Partial Public Class BdgFinca
         Dim frm As New FormularioTexto
         frm.Texto = strTexto
         frm.SoloLectura = False
-        If frm.ShowDialog() = DialogResult.Yes Then
+        If frm.ShowDialog() = DialogResult.OK Then
             Me.gridFincaHistorico.SetValue("Clones", frm.Texto)
         End If
     End Sub
@@ -243,7 +243,9 @@ Partial Public Class BdgFinca
 
     Private Sub jngFinMun_RecordUpdated(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdClones.RecordUpdated, grdClones.RecordAdded, jngFinMun.RecordAdded, jngFinMun.RecordUpdated
         Dim objGrid As Grid = CType(sender, Grid)
-        Dim dblSuperTotal As Double = FwISuperViñedo.Text
+        Dim dblSuperTotal As Double
+        ' An empty vineyard surface counts as 0.
+        If Length(FwISuperViñedo.Text) > 0 Then dblSuperTotal = FwISuperViñedo.Text
         Dim dblValor As Double
         Dim dtTable As DataTable = CType(objGrid.DataSource, DataTable)
         If Not dtTable Is Nothing AndAlso dtTable.Rows.Count > 0 Then

@@ -67,6 +67,33 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>La Loma's working vineyard at 110%, a change of its vines saved is refused and writes no history row.</summary>
+    <Test()> Public Sub FincaConFincasDeTrabajoSobreCienNoGuardaHistorico()
+        Dim sigpac As New BdgFincaSigpac
+        Dim historico As New BdgFincaHistorico
+        Dim dt As DataTable = sigpac.AddNewForm()
+        dt.Rows(0)("IDFincaSigpac") = LaLoma
+        dt.Rows(0)("IDFinca") = ParcelaAlta
+        dt.Rows(0)("Porcentaje") = 110
+        sigpac.Update(dt)
+        Dim form As SimpleMnto = AbrirLaLoma()
+        Try
+            form.CurrentRow("NCepas") = 7600
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Comando(form, "Ok"), DialogResult.Yes)
+            CollectionAssert.Contains(textos, "El porcentaje total de las fincas de trabajo no puede ser mayor a 100.")
+            Assert.AreEqual(0, historico.Filter(New GuidFilterItem("IDFinca", LaLoma)).Rows.Count)
+        Finally
+            Pantallas.Cerrar()
+            Dim h As DataTable = historico.Filter(New GuidFilterItem("IDFinca", LaLoma))
+            If h.Rows.Count > 0 Then historico.Delete(h)
+            sigpac.Delete(sigpac.Filter(New GuidFilterItem("IDFincaSigpac", LaLoma)))
+            Dim bo As New BdgFinca
+            Dim f As DataTable = bo.SelOnPrimaryKey(LaLoma)
+            f.Rows(0)("NCepas") = 7500
+            bo.Update(f)
+        End Try
+    End Sub
+
     ''' <summary>"Crear Obra" on a vineyard with no project copies the model project chosen (B005MOD, its pruning work) into the vineyard's parent project.</summary>
     <Test()> Public Sub FincaCreaSuObraDesdeUnaObraModelo()
         Dim form As SimpleMnto = AbrirLaLoma()
