@@ -112,7 +112,7 @@ Public Class CIImportacionPartesTrabajoFinca
                     Columna.Key = "Fecha"
                     Columna.Caption = "Fecha"
                     Columna.EditType = Janus.Windows.GridEX.EditType.CalendarCombo
-                    Columna.FormatString = "dd/mm/YYYY"
+                    Columna.FormatString = "dd/MM/yyyy"
                     grid.Columns.Add(Columna)
 
 
@@ -198,7 +198,7 @@ Public Class CIImportacionPartesTrabajoFinca
                     Columna.DataMember = "Fecha"
                     Columna.Key = "Fecha"
                     Columna.Caption = "Fecha"
-                    Columna.FormatString = "dd/mm/YYYY"
+                    Columna.FormatString = "dd/MM/yyyy"
                     Columna.EditType = Janus.Windows.GridEX.EditType.CalendarCombo
                     grid.Columns.Add(Columna)
 
@@ -319,7 +319,7 @@ Public Class CIImportacionPartesTrabajoFinca
     End Sub
 
     ''' <summary>
-    ''' Adds the Error and Mensaje columns unless both are already present, so the bound grid
+    ''' Adds whichever of the Error and Mensaje columns is missing, so the bound grid
     ''' columns and the business check have fields to fill.
     ''' </summary>
     Private Function TratarExcel(ByVal dttSource As DataTable) As DataTable
@@ -328,8 +328,8 @@ Public Class CIImportacionPartesTrabajoFinca
         If dttSource.Columns.Contains("Error") And dttSource.Columns.Contains("Mensaje") Then
             Return dttSource
         Else
-            dttSource.Columns.Add("Error", GetType(Boolean))
-            dttSource.Columns.Add("Mensaje", GetType(String))
+            If Not dttSource.Columns.Contains("Error") Then dttSource.Columns.Add("Error", GetType(Boolean))
+            If Not dttSource.Columns.Contains("Mensaje") Then dttSource.Columns.Add("Mensaje", GetType(String))
         End If
 
         Return dttSource
@@ -351,12 +351,12 @@ Public Class CIImportacionPartesTrabajoFinca
         End If
 
         Dim strexcelconnect As New OleDb.OleDbConnection(strConnect)
-        strexcelconnect.Open()
 
         Dim dsData As New DataSet
         Dim dadCommand As OleDb.OleDbCommand
 
         Try
+            strexcelconnect.Open()
             Select Case CInt(CmbTipoPlantilla.Value)
 
                 Case enumBdgOrigenParteAgrupado.Trabajo
@@ -486,7 +486,7 @@ Public Class CIImportacionPartesTrabajoFinca
             Dim ProgressForm As Cyrinex.Expertis.Application.ERP.CommonClasses.FrmProgresoProceso
 
             ' Saving always runs a fresh check first and goes ahead only if no row is flagged. The
-            ' result is not bound to the grid.
+            ' result is bound to the grid only when a row is flagged.
             dtaChequeado = ChequeoDeDatos()
 
             DrCh = dtaChequeado.Select("Error = 1")
@@ -514,6 +514,7 @@ Public Class CIImportacionPartesTrabajoFinca
 
             Else
 
+                grid.DataSource = dtaChequeado
                 grid.Columns("Error").Visible = True
                 grid.Columns("Mensaje").Visible = True
 
