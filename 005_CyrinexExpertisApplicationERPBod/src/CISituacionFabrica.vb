@@ -130,7 +130,7 @@ Public Class CISituacionFabrica
         Me.Grid.AddSeparator()
         Me.Grid.Actions.Add(Me.cnABRIR_OF, New ActionProcedure(AddressOf Me.AccionAbrirOf), _
                             ExpertisApp.GetIcon("xOrdenesFabricacion.ico"))
-        Me.Grid.Actions.Add(cnABRIR_PVC, New ActionProcedure(AddressOf AccionAbrirPedidoVenta), ExpertisApp.GetIcon("xPedidosVenta.ico.ico"))
+        Me.Grid.Actions.Add(cnABRIR_PVC, New ActionProcedure(AddressOf AccionAbrirPedidoVenta), ExpertisApp.GetIcon("xPedidosVenta.ico"))
         Me.Grid.AddSeparator()
         Me.Grid.Actions.Add(cnMOSTRAR_PROPUESTA_OPERACION_REAL, New ActionProcedure(AddressOf AccionMostrarPropuestaOperacionReal), ExpertisApp.GetIcon("data_replace.ico"))
     End Sub
@@ -601,11 +601,11 @@ Public Class CISituacionFabrica
             ExpertisApp.GenerateMessage("La Orden no tiene vino como Componente para el Origen de la Operación.")
             Exit Sub
         End If
-        Dim dtDtoFechaOp As Date = CDate(cbxFechaOperacion.Value)
-        If Length(dtDtoFechaOp) = 0 Then
+        If Length(cbxFechaOperacion.Value) = 0 Then
             ExpertisApp.GenerateMessage("Introduce la Fecha.")
             Exit Sub
         End If
+        Dim dtDtoFechaOp As Date = CDate(cbxFechaOperacion.Value)
 
         Dim dbkCantidad As Double = Nz(Me.Grid.Value("CantidadMarca1"), 0)
         If dbkCantidad <= 0 Then
@@ -663,7 +663,7 @@ Public Class CISituacionFabrica
 
         ' Only the first proposal is shown, in the real-operations panel selected by its
         ' caption.
-        If Not result Is Nothing AndAlso Not result.lstPropuestas Is Nothing AndAlso Not result.lstPropuestas.First Is Nothing Then
+        If Not result Is Nothing AndAlso Not result.lstPropuestas Is Nothing AndAlso result.lstPropuestas.Any AndAlso Not result.lstPropuestas.First Is Nothing Then
             Me.BdgCtrlOperacionGraficoReal.GetDatosPropuestaOperacion(result.lstPropuestas.First)
 
             GeneralPanelAdicional.SeleccionarPanel(Me.MyAdditionalPanel, "Configurador de Operaciones Reales", True)
