@@ -38,7 +38,9 @@ Partial Public Class CtrlDeposito
         Dim Region As New Region(myPath)
         ' Only the invalidated area is filled.
         Region.Intersect(e.ClipRectangle)
-        graph.FillRegion(New SolidBrush(Color.WhiteSmoke), Region)
+        Using fondo As New SolidBrush(Color.WhiteSmoke)
+            graph.FillRegion(fondo, Region)
+        End Using
         ' Pintar cada uno de los volumenes con el color correspondiente
         If Not Volumenes Is Nothing Then
             Dim actualY As Integer = Height
@@ -52,13 +54,18 @@ Partial Public Class CtrlDeposito
                 ' Empty rectangles are skipped because a zero size cannot be filled.
                 If RectV.Width > 0 AndAlso RectV.Height > 0 Then
                     curRegion.Intersect(RectV)
-                    graph.FillRegion(New LinearGradientBrush(RectV, Color.DarkGray, Volume.Color, LinearGradientMode.Horizontal), curRegion)
+                    Using grad As New LinearGradientBrush(RectV, Color.DarkGray, Volume.Color, LinearGradientMode.Horizontal)
+                        graph.FillRegion(grad, curRegion)
+                    End Using
                 End If
+                curRegion.Dispose()
                 actualY -= altoMiV
             Next
         End If
 
-        graph.DrawPath(New Pen(Color.Gray), myPath)
+        Using borde As New Pen(Color.Gray)
+            graph.DrawPath(borde, myPath)
+        End Using
 
         'Pintar el texto
         Dim TextSize As SizeF = graph.MeasureString(Text, Font)
@@ -78,6 +85,11 @@ Partial Public Class CtrlDeposito
         Dim rctText As New RectangleF(0, (Height - TextSize.Height) / 2, Width, TextSize.Height)
 
         graph.DrawString(Text, Fuente, b, rctText, strF)
+        If scale <> 1 Then Fuente.Dispose()
+        b.Dispose()
+        strF.Dispose()
+        Region.Dispose()
+        myPath.Dispose()
 
         MyBase.PaintControlModel(e)
 
