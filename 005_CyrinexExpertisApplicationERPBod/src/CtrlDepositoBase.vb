@@ -85,6 +85,7 @@ Public MustInherit Class CtrlDepositoBase
     Public ReadOnly Property Ocuped() As Integer
         Get
             Dim mocu As Integer
+            If Me.Volumenes Is Nothing Then Return 0
             Dim it As Volumen
             For Each it In Me.Volumenes
                 ' mocu is an Integer, so each running sum is rounded back to a whole number.
@@ -181,14 +182,18 @@ Public Class CtrlDepositoDesglose
                     ' Layers are scaled against their own sum, not Capacidad, so together they
                     ' span the whole control height. Height 200 with lots of 30 and 90 gives
                     ' 50 and 150 pixels.
-                    Dim altura As Integer = CInt(Me.Height * it.Cantidad / total)
+                    Dim altura As Integer = 0
+                    If total <> 0 Then altura = CInt(Me.Height * it.Cantidad / total)
                     Dim rect As New Rectangle(0, posY - altura, Me.Width, altura)
                     ' An empty rectangle cannot make a LinearGradientBrush, so zero-height
                     ' layers are not filled, but their text is still drawn.
                     If rect.Width > 0 AndAlso rect.Height > 0 Then
                         r2.Intersect(rect)
-                        graphic.FillRegion(New LinearGradientBrush(rect, Color.DarkGray, it.Color, LinearGradientMode.Horizontal), r2)
+                        Using lgb As New LinearGradientBrush(rect, Color.DarkGray, it.Color, LinearGradientMode.Horizontal)
+                            graphic.FillRegion(lgb, r2)
+                        End Using
                     End If
+                    r2.Dispose()
 
                     iText.Color = General.GetForeColor(it.Color)
 
@@ -200,7 +205,11 @@ Public Class CtrlDepositoDesglose
 
             End If
 
-            graphic.DrawPath(New Pen(Color.Gray), gp)
+            Using pn As New Pen(Color.Gray)
+                graphic.DrawPath(pn, gp)
+            End Using
+            r.Dispose()
+            gp.Dispose()
         End If
     End Sub
 
@@ -420,7 +429,8 @@ Public Class CtrlDepositoVariablesBarrasExteriores
                 Dim r2 As Region = New Region(gp)
                 ' Heights are relative to Capacidad rather than the sum of the lots, so the
                 ' layers need not reach the top.
-                Dim altura As Integer = CInt(posY * it.Cantidad / Me.Capacidad)
+                Dim altura As Integer = 0
+                If Me.Capacidad <> 0 Then altura = CInt((Me.Height - 2 * VerticalOffset) * it.Cantidad / Me.Capacidad)
                 Dim rect As New Rectangle(HorizontalOffset, posY - altura, anchoDeposito, altura)
                 If rect.Width > 0 AndAlso rect.Height > 0 Then
                     r2.Intersect(rect)
@@ -500,7 +510,7 @@ Public Class CtrlDepositoVariablesBarrasExteriores
         If Me.Variables.Length > 3 Then
             Dim porcentaje As Double = GetPorcentajeVariable(Me.Variables(3))
             If CInt(alturaVuelta * porcentaje) <> 0 Then
-                rCuadrado = New Rectangle(Width - CN_anchoBarraInfo, (alturaVuelta - 10 - 1), CN_anchoBarraInfo - 1, alturaVuelta * porcentaje)
+                rCuadrado = New Rectangle(Width - CN_anchoBarraInfo, Me.VerticalOffset + 10 + alturaVuelta - CInt(alturaVuelta * porcentaje), CN_anchoBarraInfo - 1, CInt(alturaVuelta * porcentaje))
                 r.Intersect(rCuadrado)
                 mGrph.FillRegion(New LinearGradientBrush(rCuadrado, Me.Variables(3).ColorMinimo, Me.Variables(3).ColorMaximo, LinearGradientMode.Vertical), r)
             End If
@@ -519,7 +529,7 @@ Public Class CtrlDepositoVariablesBarrasExteriores
 
             Dim porcentaje As Double = GetPorcentajeVariable(Me.Variables(2))
             If CInt(alturaVuelta * porcentaje) <> 0 Then
-                rCuadrado = New Rectangle(1, (alturaVuelta - 10 - 1), CN_anchoBarraInfo - 1, alturaVuelta * porcentaje)
+                rCuadrado = New Rectangle(1, Me.VerticalOffset + 10 + alturaVuelta - CInt(alturaVuelta * porcentaje), CN_anchoBarraInfo - 1, CInt(alturaVuelta * porcentaje))
                 r.Intersect(rCuadrado)
                 mGrph.FillRegion(New LinearGradientBrush(rCuadrado, Me.Variables(2).ColorMinimo, Me.Variables(2).ColorMaximo, LinearGradientMode.Vertical), r)
             End If
@@ -554,6 +564,7 @@ Public Class CtrlDepositoVariablesBarrasExteriores
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
         mGrph.DrawString(Me.Text, f, iFont, rectText, sf)
+        If factor <> 1 Then f.Dispose()
 
     End Sub
 
@@ -629,7 +640,8 @@ Public Class CtrlDepositoVariablesBarrasInteriores
             Dim it As Volumen
             For Each it In Me.Volumenes
                 Dim r2 As Region = New Region(gp)
-                Dim altura As Integer = CInt(posY * it.Cantidad / Me.Capacidad)
+                Dim altura As Integer = 0
+                If Me.Capacidad <> 0 Then altura = CInt((Me.Height - 2 * VerticalOffset) * it.Cantidad / Me.Capacidad)
                 rect = New Rectangle(HorizontalOffset, posY - altura, anchoDeposito, altura)
                 If rect.Width > 0 AndAlso rect.Height > 0 Then
                     r2.Intersect(rect)
@@ -657,6 +669,7 @@ Public Class CtrlDepositoVariablesBarrasInteriores
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
         mGrph.DrawString(Me.Text, f, iFont, rectText, sf)
+        If Not f Is Me.Font Then f.Dispose()
 
     End Sub
 

@@ -75,4 +75,20 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>A breakdown tank whose lots all hold nothing paints its empty outline.</summary>
+    <Test()> Public Sub DesgloseConLotesVaciosSePinta()
+        Using ctrl As New Cyrinex.Expertis.Application.ERP.Bodega.CtrlDepositoDesglose, bmp As New System.Drawing.Bitmap(60, 100), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
+            ctrl.Size = New System.Drawing.Size(60, 100)
+            ctrl.Volumenes = New Cyrinex.Expertis.Application.ERP.Bodega.Volumen() {
+                New Cyrinex.Expertis.Application.ERP.Bodega.Volumen(Guid.NewGuid(), 0, System.Drawing.Color.Red, "T1"),
+                New Cyrinex.Expertis.Application.ERP.Bodega.Volumen(Guid.NewGuid(), 0, System.Drawing.Color.Blue, "T2")}
+            Dim pintar As Reflection.MethodInfo = GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Try
+                pintar.Invoke(ctrl, New Object() {New PaintEventArgs(g, New System.Drawing.Rectangle(0, 0, 60, 100))})
+            Catch ex As Reflection.TargetInvocationException
+                Assert.Fail(ex.InnerException.ToString())
+            End Try
+        End Using
+    End Sub
+
 End Class
