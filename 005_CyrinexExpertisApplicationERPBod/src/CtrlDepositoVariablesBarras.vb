@@ -81,7 +81,10 @@ Public Class CtrlDepositoVariablesBarras
                     regionRelleno.Intersect(rectVariable2)
                     ' The vertical gradient puts ColorMaximo at the top of the fill and
                     ' ColorMinimo at the bottom.
-                    mGrph.FillRegion(New Drawing2D.LinearGradientBrush(rectVariable2, Me.Variables(currentVariable).ColorMaximo, Me.Variables(currentVariable).ColorMinimo, LinearGradientMode.Vertical), regionRelleno)
+                    Using brochaRelleno As New Drawing2D.LinearGradientBrush(rectVariable2, Me.Variables(currentVariable).ColorMaximo, Me.Variables(currentVariable).ColorMinimo, LinearGradientMode.Vertical)
+                        mGrph.FillRegion(brochaRelleno, regionRelleno)
+                    End Using
+                    regionRelleno.Dispose()
                 End If
 
                 ' Amount and abbreviation are drawn only when the bar is at least 25 px wide
@@ -94,6 +97,8 @@ Public Class CtrlDepositoVariablesBarras
 
                     mGrph.DrawString(CStr(Me.Variables(currentVariable).Cantidad), Me.Font, fnt, rectVariable.X + (porcion / 2), rectVariable.Y + 10, strFormat)
                     mGrph.DrawString(Me.Variables(currentVariable).Abreviatura, Me.Font, fnt, rectVariable.X + (porcion / 2), rectVariable.Y + altoMax - 20, strFormat)
+                    fnt.Dispose()
+                    strFormat.Dispose()
                 End If
                 currentVariable += 1
             End If
