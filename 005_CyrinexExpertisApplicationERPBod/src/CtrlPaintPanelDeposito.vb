@@ -216,6 +216,7 @@ Partial Public Class CtrlPaintPanelDeposito
             ' path leaves no background. An image loaded with Image.FromFile keeps its file open
             ' while it is held.
             If Not Me.DesignMode Then
+                If Not mCurrentImage Is Nothing Then mCurrentImage.Dispose()
                 mCurrentImage = Nothing
                 If Length(mPathImage) > 0 Then
                     If IO.File.Exists(mPathImage) Then mCurrentImage = Image.FromFile(mPathImage)
@@ -280,7 +281,11 @@ Partial Public Class CtrlPaintPanelDeposito
 
         ' Clearing removes every tank control, including the hover popup. The popup is added back
         ' and hidden so later hovers can still show it.
+        Dim oCtrlsAnteriores() As CtrlDepositoBase = Me.Controls.OfType(Of CtrlDepositoBase)().ToArray()
         Me.Controls.Clear()
+        For Each oCtrlAnterior As CtrlDepositoBase In oCtrlsAnteriores
+            oCtrlAnterior.Dispose()
+        Next
         Controls.Add(Me.FrmInfoVar)
         Me.FrmInfoVar.Hide()
         If dtDepositos Is Nothing OrElse dtDepositos.Rows.Count = 0 Then Return
