@@ -53,9 +53,11 @@ Public Class CtrlPilaBarricas
             Dim vol As Volumen = GetVolumen(i + 1)
             ' Barrels past the last content are left unfilled and show only their outline.
             If Not vol Is Nothing Then
-                Dim barrelRegion As New Region(path)
-                e.Graphics.FillRegion(New SolidBrush(vol.Color), barrelRegion)
+                Using barrelRegion As New Region(path), barrelBrush As New SolidBrush(vol.Color)
+                    e.Graphics.FillRegion(barrelBrush, barrelRegion)
+                End Using
             End If
+            path.Dispose()
             i += 1
         End While
         If Orientacion = OrientacionBarrica.Frente Then
@@ -86,6 +88,7 @@ Public Class CtrlPilaBarricas
     ''' </summary>
     Protected Overrides Sub OnSizeChanged(ByVal e As System.EventArgs)
 
+        MyBase.OnSizeChanged(e)
         SetSize()
 
     End Sub
@@ -128,14 +131,20 @@ Public Class CtrlPilaBarricas
     ''' </summary>
     Private Sub SetSize()
         If Orientacion = 0 Then
-            Dim sz As SizeF = CreateGraphics.MeasureString(Text, Font)
+            Dim sz As SizeF
+            Using g As Graphics = CreateGraphics()
+                sz = g.MeasureString(Text, Font)
+            End Using
             Dim w As Integer = CInt(sz.Width + (bw + 1) * Base)
             If Len(Text) > 0 Then
                 w += sep
             End If
             Size = New Size(w, bh)
         Else
-            Dim sz As SizeF = CreateGraphics.MeasureString(Text, Font)
+            Dim sz As SizeF
+            Using g As Graphics = CreateGraphics()
+                sz = g.MeasureString(Text, Font)
+            End Using
             Dim w As Integer = CInt(sz.Width)
             If w < bh + 1 Then w = bh + 1
             Dim h As Double = (bw + 1) * Base + Font.GetHeight
@@ -208,6 +217,7 @@ Public Class CtrlPilaBarricas
 
         If Not oBarDet Is Nothing Then
             oBarDet.Parent.Controls.Remove(oBarDet)
+            oBarDet.Dispose()
             oBarDet = Nothing
         End If
 
