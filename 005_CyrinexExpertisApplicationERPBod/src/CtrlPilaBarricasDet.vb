@@ -27,7 +27,9 @@ Public Class CtrlPilaBarricasDet
 
         mGrph.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
 
-        mGrph.DrawLine(New Drawing.Pen(Drawing.Color.Gray, 2), 0, 0, Width, 0)
+        Using pn As New Drawing.Pen(Drawing.Color.Gray, 2)
+            mGrph.DrawLine(pn, 0, 0, Width, 0)
+        End Using
 
         Dim Regions(-1) As Drawing.Region
         ' Regions are indexed by Volumen.Index, so each content's Index must be its position in
@@ -75,7 +77,9 @@ Public Class CtrlPilaBarricasDet
             For i As Integer = 0 To Bars.Length - 1
                 Dim r As Rectangle = GetBarrRect(Bars(i), mDiametro, rFloor, rLeft)
                 mGrph.DrawArc(Pens.Gray, r, 0, 360)
-                mGrph.FillEllipse(New SolidBrush(Bars(i).Color), r)
+                Using br As New SolidBrush(Bars(i).Color)
+                    mGrph.FillEllipse(br, r)
+                End Using
 
                 If Bars(i).Selected Then mIndexS = Bars(i).Volumen.Index
 
@@ -94,7 +98,9 @@ Public Class CtrlPilaBarricasDet
 
             If mIndexS >= 0 Then
                 Dim v As Volumen = Volumenes(mIndexS)
-                mGrph.FillRegion(New SolidBrush(Color.FromArgb(50, Color.Blue)), Regions(mIndexS))
+                Using brSel As New SolidBrush(Color.FromArgb(50, Color.Blue))
+                    mGrph.FillRegion(brSel, Regions(mIndexS))
+                End Using
             End If
 
             'Display each volume's text at the middle of its region
@@ -123,6 +129,8 @@ Public Class CtrlPilaBarricasDet
                     End If
 
                 Next
+                fn.Dispose()
+                sg.Dispose()
             End If
 
             'Restore the transformation
@@ -140,9 +148,18 @@ Public Class CtrlPilaBarricasDet
                 Dim sName As String = Name & " (" & NBar() & ")"
                 Dim sz As SizeF = mGrph.MeasureString(sName, Font)
                 Dim w As Integer = CInt(sz.Width)
-                mGrph.DrawString(sName, New Font(Font, FontStyle.Bold), Brushes.Black, Width / 2 - w / 2, 0)
+                Using fnName As New Font(Font, FontStyle.Bold)
+                    mGrph.DrawString(sName, fnName, Brushes.Black, Width / 2 - w / 2, 0)
+                End Using
             End If
 
+            For Each rg As Drawing.Region In Regions
+                If Not rg Is Nothing Then rg.Dispose()
+            Next
+
+        ElseIf Orientacion = OrientacionBarrica.Respaldo Then
+            mGrph.TranslateTransform(0, Height)
+            mGrph.RotateTransform(-90)
         End If
 
     End Sub
@@ -424,6 +441,7 @@ Public Class CtrlPilaBarricasDet
         ' Hit testing reuses the diameter from the last paint and tests each barrel's bounding
         ' square. The first match in fill order wins.
         Dim rFloor As Integer = Height - 1, rLeft As Integer = GetLeft(mDiametro)
+        If Orientacion = OrientacionBarrica.Respaldo Then p = New Point(p.Y, Height - p.X)
 
         For i As Integer = 0 To Bars.Length - 1
             Dim r As Rectangle = GetBarrRect(Bars(i), mDiametro, rFloor, rLeft)
