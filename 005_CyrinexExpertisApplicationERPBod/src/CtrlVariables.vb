@@ -43,18 +43,19 @@ Public Class CtrlVariables
         Dim currentVariable As Integer
         Dim sze As System.Drawing.SizeF
 
-        mGrph.DrawString(texto, fuente, New System.Drawing.SolidBrush(System.Drawing.Color.Black), CSng(Me.HorizontalOffset), CSng(Me.VerticalOffset))
+        mGrph.DrawString(texto, fuente, System.Drawing.Brushes.Black, CSng(Me.HorizontalOffset), CSng(Me.VerticalOffset))
 
         ' The first bar starts below the title: title height + 15 + 2. For example, a 13 px
         ' title gives 30.
         posY = CInt(CN_AnchoBarraInfo + Me.VerticalOffset + mGrph.MeasureString(texto, fuente).Height)
         currentVariable = 0
-        While currentVariable < Me.Variables.Length AndAlso posY < (Me.Width - 2 * Me.HorizontalOffset)
+        While currentVariable < Me.Variables.Length AndAlso posY < (Me.Height - 2 * Me.VerticalOffset)
             Me.PintarVariable(mGrph, Me.Variables(currentVariable), posY)
             ' Each row takes the bar height plus the vertical offset, so rows are 17 px apart.
             posY += Me.VerticalOffset + CtrlVariables.CN_AnchoBarraInfo
             currentVariable += 1
         End While
+        fuente.Dispose()
 
     End Sub
 
@@ -81,13 +82,17 @@ Public Class CtrlVariables
             ' than anchura.
             regionRelleno.Intersect(rectVariable2)
             ' The gradient runs from ColorMinimo at the left to ColorMaximo at the right.
-            mGrph.FillRegion(New Drawing2D.LinearGradientBrush(rectVariable2, variable.ColorMinimo, variable.ColorMaximo, LinearGradientMode.Horizontal), regionRelleno)
+            Using brochaRelleno As New Drawing2D.LinearGradientBrush(rectVariable2, variable.ColorMinimo, variable.ColorMaximo, LinearGradientMode.Horizontal)
+                mGrph.FillRegion(brochaRelleno, regionRelleno)
+            End Using
+            regionRelleno.Dispose()
         End If
 
         Dim texto As String = String.Format("{0}: {1} {2}", variable.Abreviatura, variable.Cantidad, variable.UDMedida)
         Dim fuente As Font = Me.GetFont(mGrph.MeasureString(texto, Me.Font))
         ' The label is drawn over the bar, starting at its top-left corner.
-        mGrph.DrawString(texto, fuente, New System.Drawing.SolidBrush(System.Drawing.Color.Black), CSng(Me.HorizontalOffset), CSng(currentVerticalOffset))
+        mGrph.DrawString(texto, fuente, System.Drawing.Brushes.Black, CSng(Me.HorizontalOffset), CSng(currentVerticalOffset))
+        If Not fuente Is Me.Font Then fuente.Dispose()
 
     End Sub
 #End Region
