@@ -121,8 +121,8 @@ Module EnviarDeposito_GraficoAGrid
                 Case enumTipoEnvio.Destino
                     If [Global].Length(data.IDTipoOperacion) > 0 Then
                         ' The new destination's wine state comes from the operation type and the
-                        ' source rows. GridOrigenOp must be set and bound to a DataTable.
-                        Dim DataOpEstado As New DataGetOperacionEstadoVino(data.IDTipoOperacion, CType(data.GridOrigenOp.DataSource, DataTable))
+                        ' source rows, if any: without GridOrigenOp only the type's state is used.
+                        Dim DataOpEstado As New DataGetOperacionEstadoVino(data.IDTipoOperacion, If(data.GridOrigenOp Is Nothing, Nothing, CType(data.GridOrigenOp.DataSource, DataTable)))
                         Dim IDEstado As String = ExpertisApp.ExecuteTask(Of DataGetOperacionEstadoVino, String)(AddressOf GetOperacionEstadoVino, DataOpEstado)
                         CType(oGridDestino, GridEX).SetValue("IDEstadoVino", IDEstado)
                     End If
