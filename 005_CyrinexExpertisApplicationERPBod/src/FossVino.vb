@@ -217,6 +217,7 @@ Partial Public Class FossVino
 
                 Dim Conn As New Odbc.OdbcConnection("Driver={Microsoft Access Driver (*.mdb)};Dbq=" & filename)
                 Conn.Open()
+                Try
 
                 Dim queryString As String
                 ' The Access WHERE clause is composed from the text of the top date panel. When
@@ -251,7 +252,7 @@ Partial Public Class FossVino
                     ' before the first non-blank SampleId keep IDControl 0.
                     While AccessReader.Read
                         rowResultDT = resultDt.NewRow
-                        strSampId = Trim(CStr(AccessReader("SampleId")) & String.Empty)
+                        strSampId = Trim(Convert.ToString(AccessReader("SampleId")) & String.Empty)
                         If strSampId = "D46/" Then
                             strSampId = "D46/"
                         End If
@@ -292,9 +293,11 @@ Partial Public Class FossVino
                     End While
 
                 End If
-                Conn.Close()
 
                 Return resultDt
+                Finally
+                    Conn.Close()
+                End Try
             End If
         End If
         ' Cancelling the file dialog also returns Nothing. The caller then reports that the Access
@@ -366,6 +369,7 @@ Partial Public Class FossVino
                 Dim filename As String = OpenDialog.FileName
                 If Len(filename) > 0 Then
                     Dim myFile As New System.IO.StreamReader(filename)
+                    Try
                     Dim strLine As String
                     strLine = myFile.ReadLine
                     Dim BdgFossVino As New BdgFossVino
@@ -380,7 +384,9 @@ Partial Public Class FossVino
 
                         strLine = myFile.ReadLine
                     End While
-                    myFile.Close()
+                    Finally
+                        myFile.Close()
+                    End Try
                 End If
             End If
         End If
