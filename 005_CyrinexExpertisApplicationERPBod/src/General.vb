@@ -104,7 +104,7 @@ Module General
             Dim strFilePath As String = System.IO.Path.Combine(mstrRutaTrazabilidad, strControlName & "." & cTRAZABILIDAD_FILENAME)
             '
             ' 2.- Crear el Archivo, en caso que exista, reemplazarlo..
-            Dim objBuffer As System.IO.StreamWriter = System.IO.File.CreateText(strFilePath)
+            Using objBuffer As System.IO.StreamWriter = System.IO.File.CreateText(strFilePath)
             '
             ' 3.- Escribir el contenido del Buffer en el Archivo... :-S con ";"
             Dim strBuffer As String
@@ -116,6 +116,7 @@ Module General
             Next
             If Length(strBuffer) > 0 Then objBuffer.Write(strBuffer)
             objBuffer.Close()
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -477,7 +478,7 @@ Module General
                        CInt(drNew("Ancho")), _
                        CInt(drNew("Alto")), _
                        CBool(drNew("Bloqueado")), _
-                       CStr(drNew("DescDeposito") & String.Empty), _
+                       CStr(dr("DescDeposito") & String.Empty), _
                        rv)
 
                 End If
