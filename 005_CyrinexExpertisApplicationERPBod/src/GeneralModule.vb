@@ -72,7 +72,10 @@ Public Class Grafo
         Set(ByVal Value As String)
             mImageFile = Value
             ' A path that does not exist leaves any image loaded earlier in place.
-            If File.Exists(Value) Then mImage = New Bitmap(mImageFile)
+            If File.Exists(Value) Then
+                If Not mImage Is Nothing Then mImage.Dispose()
+                mImage = New Bitmap(mImageFile)
+            End If
         End Set
     End Property
     Public ReadOnly Property Shapes() As ShapeCollection
@@ -89,8 +92,9 @@ Public Class Grafo
             ' through this property's setter gives Nothing here.
             If Len(mImageFile) Then
                 Dim st As New MemoryStream
-                Dim b As New Bitmap(mImageFile)
-                b.Save(st, Imaging.ImageFormat.Jpeg)
+                Using b As New Bitmap(mImageFile)
+                    b.Save(st, Imaging.ImageFormat.Jpeg)
+                End Using
                 Return st.ToArray
             Else
                 Return Nothing
@@ -224,10 +228,13 @@ Public Class Shape
             p = New Pen(BorderColor, sttngs.DefaultPenWidth)
         End If
         grf.DrawPath(p, Me.GraphicsPath)
+        If Not BorderColor.IsEmpty Then p.Dispose()
         If Not BackColor.Equals(Color.Empty) Then
             ' Filled after the outline, so the fill covers the inner part of the border
             ' stroke.
-            grf.FillPath(New SolidBrush(BackColor), GraphicsPath)
+            Using bb As New SolidBrush(BackColor)
+                grf.FillPath(bb, GraphicsPath)
+            End Using
         End If
         If Locked Then
 
@@ -244,6 +251,8 @@ Public Class Shape
         ' VarText goes on a second line only when it is not empty.
         If Len(VarText) Then strng = strng & vbNewLine & VarText
         grf.DrawString(strng, sttngs.DefaultFont, br, bounds, frmt)
+        If Not ForeColor.IsEmpty Then br.Dispose()
+        frmt.Dispose()
     End Sub
 End Class
 
@@ -311,12 +320,12 @@ Public MustInherit Class MoveableControl
     ByVal e As EventArgs)
         mOver = True
         Invalidate()
-        RaiseEvent MouseLeaveCtrl(Me, e)
     End Sub
     Protected Overrides Sub OnMouseLeave( _
     ByVal e As EventArgs)
         mOver = False
         Invalidate()
+        RaiseEvent MouseLeaveCtrl(Me, e)
 
     End Sub
     Protected Overrides Sub OnMouseMove( _
@@ -390,21 +399,27 @@ Public MustInherit Class MoveableControl
         Dim grphcs As Graphics = e.Graphics
         If mSelected Then
             ' The selection frame is always 120 pixels wide, whatever the control's width.
-            grphcs.DrawRectangle(New Pen(Color.Blue), 0, 0, 120, Height - 1)
+            Using pn As New Pen(Color.Blue)
+                grphcs.DrawRectangle(pn, 0, 0, 120, Height - 1)
+            End Using
 
         End If
         If mOver AndAlso Not mLocked Then
             Dim reg As Region = grphcs.Clip
             ' Leaves a 3-pixel band along the edges of the clip area for the hatched frame.
             reg.Exclude(Rectangle.Inflate(e.ClipRectangle, -3, -3))
-            grphcs.FillRegion( _
-              New HatchBrush(HatchStyle.DarkUpwardDiagonal, Color.Blue, Color.White), reg)
+            Using hb As New HatchBrush(HatchStyle.DarkUpwardDiagonal, Color.Blue, Color.White)
+                grphcs.FillRegion(hb, reg)
+            End Using
+            reg.Dispose()
 
             ' A 7 by 7 square in the bottom-right corner. The rest of the rectangle falls
             ' outside the control.
+            If Not SizeGripRgn Is Nothing Then SizeGripRgn.Dispose()
             SizeGripRgn = New Region(New Rectangle(Me.Width - 7, Me.Height - 7, Width, Height))
-            grphcs.FillRegion( _
-              New SolidBrush(Color.Blue), SizeGripRgn)
+            Using sb As New SolidBrush(Color.Blue)
+                grphcs.FillRegion(sb, SizeGripRgn)
+            End Using
         End If
     End Sub
 End Class

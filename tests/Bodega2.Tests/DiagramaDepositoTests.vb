@@ -91,4 +91,17 @@ Partial Public Class BodegaMaestrosTests
         End Using
     End Sub
 
+    ''' <summary>A tank tells its leave (MouseLeaveCtrl, which empties the hover popup) when the pointer leaves it, not when it enters.</summary>
+    <Test()> Public Sub DepositoAvisaDeLaSalidaDelRatonAlSalir()
+        Using ctrl As New Cyrinex.Expertis.Application.ERP.Bodega.CtrlDepositoDesglose
+            Dim avisos As Integer = 0
+            AddHandler ctrl.MouseLeaveCtrl, Sub(sender As Object, e As EventArgs) avisos += 1
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            ctrl.GetType().GetMethod("OnMouseEnter", flags).Invoke(ctrl, New Object() {EventArgs.Empty})
+            Assert.AreEqual(0, avisos)
+            ctrl.GetType().GetMethod("OnMouseLeave", flags).Invoke(ctrl, New Object() {EventArgs.Empty})
+            Assert.AreEqual(1, avisos)
+        End Using
+    End Sub
+
 End Class
