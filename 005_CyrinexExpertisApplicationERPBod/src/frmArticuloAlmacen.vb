@@ -49,6 +49,7 @@ Public Class frmArticuloAlmacen
         ' values.
         If Length(advAlmacen.Text) <= 0 OrElse Length(advArticulo.Text) <= 0 Then
             ExpertisApp.GenerateMessage("Introduzca los valores de artículo y almacen.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Exit Sub
         End If
         Almacen = advAlmacen.Text
