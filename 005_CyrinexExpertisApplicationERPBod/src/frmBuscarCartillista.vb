@@ -41,6 +41,9 @@ Public Class frmBuscarCartillista
             mstrIdCartillista = CStr(dt.Rows(0)("IdCartillista"))
         Else
             ExpertisApp.GenerateMessage("El registro no existe.")
+            Me.Cancel = True
+            Me.Close()
+            Exit Sub
         End If
 
         Me.Cancel = False
