@@ -165,7 +165,7 @@ Public Class frmCrearOperacion
     Protected Overridable Sub SettingForm()
         ' In summary mode the quantity panel moves up into the place of the hidden info panel.
         If Not pnlInfo.Visible Then
-            FraMain.Height = pnlInfo.Location.X
+            FraMain.Height = pnlInfo.Location.Y
             pnlOFs.Top = pnlInfo.Top
         End If
 
