@@ -59,8 +59,8 @@ Partial Public Class frmDesgloseCostes
             BdgOrigenVino1.SetIDVino(New Guid() {idVino}, CurrentRow("IDDeposito") & String.Empty)
 
 
-            ' With a quantity of zero or less none of the totals, the quantity label or the record
-            ' state are set, although the grids above have already been rebound.
+            ' With a quantity of zero or less the totals are cleared, the quantity label is hidden
+            ' and the record state is not set.
             If oCosteVino.Cantidad > 0.0 Then
                 Me.ntRTDirecto.Value = oCosteVino.CosteDirecto
                 Me.ntRTIndirecto.Value = oCosteVino.CosteIndirecto
@@ -102,6 +102,29 @@ Partial Public Class frmDesgloseCostes
                 End If
 
                 Me.RecordsState = RecordsState.Modified
+            Else
+                Me.ntRTDirecto.Value = 0
+                Me.ntRTIndirecto.Value = 0
+                Me.ntRTDirectoMasIndirecto.Value = 0
+                Me.ntRTFijo.Value = 0
+                Me.ntRTVariable.Value = 0
+                Me.ntRTFijoMasVariable.Value = 0
+                Me.ntRTFiscal.Value = 0
+                Me.ntRTVino.Value = 0
+                Me.ntRtElab.Value = 0
+                Me.ntRTMaq.Value = 0
+                Me.ntRTMat.Value = 0
+                Me.ntRTMod.Value = 0
+                Me.ntRTVar.Value = 0
+                Me.ntRTUva.Value = 0
+                Me.nTrtEstanciaNave.Value = 0
+                Me.nTrtCosteInicial.Value = 0
+                Me.ntRTMatMerma.Value = 0
+                Me.FwiOcupacion.Value = 0
+                Me.ntCosteUnit.Value = 0
+                Me.FwiImporteActual.Value = 0
+                lblQFechaCalculo.Visible = False
+                ntbQFechaCalculo.Visible = False
             End If
 
         End If
@@ -281,13 +304,14 @@ Partial Public Class frmDesgloseCostes
     End Sub
 
     Protected Overridable Sub AccionVerCosteElaboracion()
-        Dim frm As New frmCosteVendimiaHist
+        Using frm As New frmCosteVendimiaHist
         ' Takes the wine of the current elaboration row.
         frm.IDVino = CType(GridElaboracion.Value("IDVino"), Guid)
         frm.ShowDialog()
+        End Using
     End Sub
     Protected Overridable Sub AccionLanzarCosteElaboracion()
-        Dim frmDialog As New frmLanzarCosteVendimiaAgrup
+        Using frmDialog As New frmLanzarCosteVendimiaAgrup
         frmDialog.ShowDialog()
 
         ' Nothing is created when the dialog is cancelled.
@@ -298,6 +322,7 @@ Partial Public Class frmDesgloseCostes
         Dim oSt As New BdgVinoMaterial.StCrearCosteVendimiaVino(frmDialog.Fecha, frmDialog.IDArticulo, frmDialog.CosteUnitario, frmDialog.Vendimia, CType(GridElaboracion.Value("IDVino"), Guid))
         ExpertisApp.ExecuteTask(Of BdgVinoMaterial.StCrearCosteVendimiaVino, Object)(AddressOf BdgVinoMaterial.CrearCosteVendimiaVino, oSt)
         ExpertisApp.GenerateMessage("Operación realizada con éxito.")
+        End Using
     End Sub
 
     Protected Overridable Sub LoadAdicionalPanel()
