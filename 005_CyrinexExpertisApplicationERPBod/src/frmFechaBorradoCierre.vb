@@ -27,8 +27,9 @@ Public Class frmFechaBorradoCierre
 
     Private Sub frmConfigCierreBodega_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' A failed accept sets mblnCancel, so the close triggered by its Cancel result is vetoed
-        ' and the dialog stays open until a date is chosen.
+        ' and the dialog stays open; the flag is then cleared so later closes proceed.
         e.Cancel = mblnCancel
+        mblnCancel = False
     End Sub
 
 End Class

@@ -110,4 +110,18 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>The deleting's date dialog, accepted without a date, stays open through the close that accept brings,
+    ''' and its close box then closes it.</summary>
+    <Test()> Public Sub FechaBorradoCierreSeCierraTrasAceptarSinFecha()
+        Using dlg As New Cyrinex.Expertis.Application.ERP.Bodega.frmFechaBorradoCierre
+            dlg.Show()
+            Dim aceptar As Cyrinex.Expertis.Engine.UI.Button = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(dlg, "cmbAceptar")
+            CollectionAssert.AreEqual(New String() {"La Fecha del Cierre es un campo Obligatorio"}, Pantallas.Responder(Sub() aceptar.PerformClick()))
+            dlg.Close()
+            Assert.IsTrue(dlg.Visible)
+            dlg.Close()
+            Assert.IsFalse(dlg.Visible)
+        End Using
+    End Sub
+
 End Class
