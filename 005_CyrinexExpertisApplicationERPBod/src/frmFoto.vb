@@ -73,7 +73,7 @@ Public Class frmFoto
                 Dim foto As System.Drawing.Bitmap = Me.foto.Image
                 ' The picture is always stored as BMP, whatever format the chosen file had.
                 foto.Save(mMemoryStream, System.Drawing.Imaging.ImageFormat.Bmp)
-                mFoto.Rows(0).Item("Foto") = mMemoryStream.GetBuffer()
+                mFoto.Rows(0).Item("Foto") = mMemoryStream.ToArray()
 
                 Dim mBusiness As New Cyrinex.Expertis.Business.Bodega.BdgFincaFoto
                 mBusiness.Update(mFoto)
@@ -87,7 +87,9 @@ Public Class frmFoto
         Dim openPhotoDialog As New OpenPhotoDialog()
 
         If openPhotoDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim oldImage As System.Drawing.Image = foto.Image
             foto.Image = openPhotoDialog.Image
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             mHasChanged = True
         End If
     End Sub
