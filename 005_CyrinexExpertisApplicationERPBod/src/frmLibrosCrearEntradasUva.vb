@@ -36,7 +36,8 @@ Public Class frmLibrosCrearEntradasUva
 
 
     Private Sub frmLibrosCrearEntradasUva_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' Vetoes the close only when the last OK click failed the date check.
+        ' Vetoes only the close that follows an OK click that failed the date check.
         e.Cancel = mblnCancel
+        mblnCancel = False
     End Sub
 End Class
