@@ -54,6 +54,7 @@ Public Class frmNuevoAnalisis
                     Me.txtAlmacen.Text = Me.mdtVino.Rows(0).Item("IDAlmacen")
                     Me.txtLote.Text = Me.mdtVino.Rows(0).Item("Lote")
                     Me.clbFechaVino.Value = Me.mdtVino.Rows(0).Item("Fecha")
+                    Me.mIDVino = Me.mdtVino.Rows(0).Item("IDVino")
                     Me.cmdBuscarVino.Enabled = False
                 ElseIf Me.mdtVino.Rows.Count > 1 Then
                     Me.cmdBuscarVino.Enabled = True

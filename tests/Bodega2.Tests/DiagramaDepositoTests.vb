@@ -104,4 +104,28 @@ Partial Public Class BodegaMaestrosTests
         End Using
     End Sub
 
+    ''' <summary>The new analysis opened for D099C, whose only wine is T99C, takes that wine: accepted with the template
+    ''' B005AN it writes T99C's analysis.</summary>
+    <Test()> Public Sub NuevoAnalisisDelDepositoConUnVinoCreaElAnalisis()
+        Dim vino As New Guid("c0990000-0000-0000-0000-000000000001")
+        Try
+            Using frm As New Cyrinex.Expertis.Application.ERP.Bodega.frmNuevoAnalisis
+                frm.IDDeposito = "D099C"
+                Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(frm, "AdvIDAnalisis").Value = "B005AN"
+                Pantallas.Campo(Of CalendarBox)(frm, "clbFechaAnalisis").Value = Date.Now
+                Dim aceptar As Reflection.MethodInfo = frm.GetType().GetMethod("cmdAceptar_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                CollectionAssert.IsEmpty(Pantallas.Responder(Sub() aceptar.Invoke(frm, New Object() {frm, EventArgs.Empty})))
+            End Using
+            Assert.AreEqual(1, New DataEngine().Filter("tbBdgVinoAnalisis", New GuidFilterItem("IDVino", vino)).Rows.Count)
+        Finally
+            Pantallas.Cerrar()
+            Dim ba As New BdgVinoAnalisis
+            For Each r As DataRow In ba.Filter(New GuidFilterItem("IDVino", vino)).Rows
+                Dim bv As New BdgVinoVariable
+                bv.Delete(bv.Filter(New GuidFilterItem("IDVinoAnalisis", r("IDVinoAnalisis"))))
+                ba.Delete(ba.SelOnPrimaryKey(r("IDVinoAnalisis")))
+            Next
+        End Try
+    End Sub
+
 End Class
