@@ -50,7 +50,13 @@ Partial Public Class prvtCV : Inherits System.Windows.Forms.UserControl : Implem
     ''' do not fire it and the two handlers cannot loop.
     ''' </summary>
     Private Sub txtMax_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaxT.Validated, txtMaxB.Validated, txtMaxTot.Validated
-        RefreshMax()
+        If CType(sender, Control).Text <> mstrMaxOnEnter Then RefreshMax()
+    End Sub
+
+    Private mstrMaxOnEnter As String
+
+    Private Sub txtMax_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaxT.Enter, txtMaxB.Enter, txtMaxTot.Enter
+        mstrMaxOnEnter = CType(sender, Control).Text
     End Sub
 
     Private Sub txtHaT_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHaT.Validated
@@ -117,12 +123,12 @@ Partial Public Class prvtCV : Inherits System.Windows.Forms.UserControl : Implem
         txtDispB.Value = FormatNumber(dblDispB, 0)
 
         If dblDispT < 0 Then
-            txtDispT.ForeColor = Color.FromArgb(255) 'Rojo
+            txtDispT.ForeColor = Color.Red 'Rojo
         Else
             txtDispT.ForeColor = Color.FromArgb(&H80000012) 'Negro
         End If
         If dblDispB < 0 Then
-            txtDispB.ForeColor = Color.FromArgb(255) 'Rojo
+            txtDispB.ForeColor = Color.Red 'Rojo
         Else
             txtDispB.ForeColor = Color.FromArgb(&H80000012) 'Negro
         End If
@@ -460,7 +466,7 @@ Partial Public Class prvtCV : Inherits System.Windows.Forms.UserControl : Implem
                 mlngNCartilla = Value
 
                 Dim dtb As DataTable
-                dtb = New Business.Bodega.BdgCartillistaVendimia().SelOnPrimaryKey(mstrIDCartillista, mlngVendimia)
+                dtb = mdttCV
 
                 If Not dtb Is Nothing AndAlso dtb.Rows.Count > 0 Then
                     dtb.Rows(0)("NCartilla") = mlngNCartilla
