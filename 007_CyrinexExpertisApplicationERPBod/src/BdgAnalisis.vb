@@ -26,6 +26,8 @@ Partial Public Class BdgAnalisis
 
     Dim mListaValores As DataTable
 
+    Dim mIDAnalisisCab As Guid = Guid.Empty
+
     Private Enum enumModoAnalisis
         ModoExistente = 0
         ModoCrearNuevo = 1
@@ -268,6 +270,7 @@ Partial Public Class BdgAnalisis
     Private Sub QueryData()
         'Adicionalmente conviene limpiar estructuras de datos en caso de volver a consultar datos
         Me.GrdVariables.DataSource = Nothing
+        mIDAnalisisCab = Guid.Empty
 
         mDtGridMeses.Rows.Clear()
         mDtGridMesesDias.Rows.Clear()
@@ -426,6 +429,7 @@ Partial Public Class BdgAnalisis
             End If
         Else
             Me.GrdVariables.DataSource = Nothing
+            mIDAnalisisCab = Guid.Empty
             Me.ClbFechaAnalisis.Value = New Date(CInt(Me.CmbAno.Value), CInt(Me.GrdMeses.GetValue("MNum")), CInt(Me.GrdMeses.CurrentColumn.Caption))
             Me.FrmAnalisisSel.Text = "Análisis Seleccionado: "
             Me.CmbEstadoNew.Value = CType(0, enumBdgEstadoAnalisisGen)
@@ -454,6 +458,7 @@ Partial Public Class BdgAnalisis
 
     Private Sub LoadAnalisisVariables(ByVal IDAnalisis As String, ByVal IDAnalisisCab As Guid)
         Me.TxtIDAnalisis.Text = IDAnalisis
+        mIDAnalisisCab = IDAnalisisCab
         Dim DenAnalisisLineas As New DataEngine
         Dim FilAnalisisVar As New GuidFilterItem("IDAnalisisCabecera", IDAnalisisCab)
         Dim DtAnalisisLin As DataTable = DenAnalisisLineas.Filter("vCIBdgAnalisisVariablesGen", FilAnalisisVar)
@@ -499,7 +504,7 @@ Partial Public Class BdgAnalisis
             Case enumModoAnalisis.ModoExistente
                 Me.CmbAnalisisNew.Enabled = True
                 Me.ClbFechaAnalisis.Enabled = True
-                Me.CmbEstado.Enabled = True
+                Me.CmbEstadoNew.Enabled = True
                 Me.BtnNuevo.Enabled = True
                 Me.BtnBorrar.Enabled = True
                 Me.GrdMeses.Enabled = True
@@ -661,16 +666,16 @@ Partial Public Class BdgAnalisis
                 dtValores.AcceptChanges()
 
                 Me.GrdVariables.DataSource = dtValores
+                mIDAnalisisCab = CType(dtMaster.Rows(0).Item("IDAnalisisCabecera"), Guid)
 
                 Me.RecordsState = Engine.UI.RecordsState.Saved
 
             Case Engine.UI.RecordsState.Modified
 
                 Dim BusAnalisisCab As New BdgAnalisisCabecera
-                ' The header is found from the DA cell of the current calendar cell. This holds
-                ' because ModoModificado disables GrdMeses, so the current cell cannot move
-                ' between the edit and the save.
-                Dim dtAnalisis As DataTable = BusAnalisisCab.SelOnPrimaryKey(Me.GrdMeses.GetValue("DA" & Me.GrdMeses.CurrentColumn.Caption))
+                ' The header is the one whose variables are shown, kept when they are loaded or
+                ' when a new analysis is saved.
+                Dim dtAnalisis As DataTable = BusAnalisisCab.SelOnPrimaryKey(mIDAnalisisCab)
                 dtAnalisis.Rows(0).Item("Estado") = Me.CmbEstadoNew.Value
                 BusAnalisisCab.Update(dtAnalisis)
 
@@ -764,11 +769,11 @@ Partial Public Class BdgAnalisis
                 'Filtro TipoAnalisis
                 Fil.Add("TipoAnalisis", FilterOperator.Equal, Me.CmbOrigen.Value)
                 'Filtro ValorOrigen
-                Fil.Add("ValorOrigen", FilterOperator.Equal, Me.AdvOrigen.Value.ToString)
+                Fil.Add("ValorOrigen", FilterOperator.Equal, Nz(Me.AdvOrigen.Value, String.Empty).ToString)
                 'Filtro Fecha1
-                Fil.Add("Fecha", FilterOperator.MoreThanOrEqual, New Date(CInt(Me.CmbAno.Value), mMesInicial, 1))
+                Fil.Add("Fecha", FilterOperator.MoreThanOrEqual, DesdeFecha)
                 'Filtro Fecha2
-                Fil.Add("Fecha", FilterOperator.LessThanOrEqual, New Date(CInt(Me.CmbAno.Value), mMesFinal, Date.DaysInMonth(CInt(Me.CmbAno.Value), mMesFinal)))
+                Fil.Add("Fecha", FilterOperator.LessThanOrEqual, HastaFecha)
 
                 Fil.Add("IDVariable", FilterOperator.Equal, Me.AdvVariable.Value)
 
@@ -984,7 +989,9 @@ Partial Public Class BdgAnalisis
         If Me.RecordsState = Engine.UI.RecordsState.Saved Then
             If Length(Me.CmbAnalisisNew.Value) > 0 Then
                 InsertVariables()
-                Me.ChangeModeAnalisis(enumModoAnalisis.ModoNuevoCreado)
+                If Me.RecordsState = Engine.UI.RecordsState.NewRecord Then
+                    Me.ChangeModeAnalisis(enumModoAnalisis.ModoNuevoCreado)
+                End If
             Else
                 ExpertisApp.GenerateMessage("Debe seleccionar un Análisis para crear sus variables.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
@@ -1021,6 +1028,7 @@ Partial Public Class BdgAnalisis
     Private Sub BdgAnalisis_QueryExecuting(ByVal sender As System.Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
         If Me.CheckFilters Then
             If Me.RecordsState <> Engine.UI.RecordsState.Saved AndAlso ExpertisApp.GenerateMessage("Existen cambios pendientes.¿Desea continuar?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+                e.Cancel = True
                 Exit Sub
             Else
                 Me.QueryData()

@@ -66,4 +66,42 @@ Partial Public Class BodegaCampoTests
         End Try
     End Sub
 
+    ''' <summary>A new analysis saved and then given another state without a new query keeps that state on itself, not on the analysis of the calendar's day.</summary>
+    <Test()> Public Sub AnalisisNuevoGuardadoCambiaSuEstadoSinConsultarDeNuevo()
+        Dim cab As New Cyrinex.Expertis.Business.Bodega.BdgAnalisisCabecera
+        Dim valores As New Cyrinex.Expertis.Business.Bodega.BdgAnalisisLineaValor
+        Dim an1 As New Guid("00700000-0000-0000-0000-0000000000a1")
+        Dim f As New Filter
+        f.Add(New GuidFilterItem("IDFinca", Finca))
+        f.Add(New DateFilterItem("Fecha", #9/21/2026#))
+        Try
+            Dim form As CIMntoBase = VerAnalisis("AN007-1")
+            Pantallas.Control(Of CalendarBox)(form, "ClbFechaAnalisis").Value = #9/21/2026#
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbAnalisisNew").Value = "AN007"
+            Pantallas.SinMensajes(Sub() Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "BtnNuevo").PerformClick())
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
+
+            Dim estado As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEstadoNew")
+            estado.Value = 2
+            Pantallas.Salir(estado)
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
+
+            Dim nuevo As DataTable = cab.Filter(f)
+            Assert.AreEqual(1, nuevo.Rows.Count)
+            Assert.AreEqual(2, CInt(nuevo.Rows(0)("Estado")))
+            Assert.AreEqual(1, CInt(cab.SelOnPrimaryKey(an1).Rows(0)("Estado")))
+        Finally
+            Pantallas.Cerrar()
+            For Each r As DataRow In cab.Filter(f).Rows
+                valores.Delete(valores.Filter(New GuidFilterItem("IDAnalisisCabecera", r("IDAnalisisCabecera"))))
+                cab.Delete(cab.SelOnPrimaryKey(r("IDAnalisisCabecera")))
+            Next
+            Dim dt As DataTable = cab.SelOnPrimaryKey(an1)
+            If dt.Rows.Count > 0 AndAlso CInt(dt.Rows(0)("Estado")) <> 1 Then
+                dt.Rows(0)("Estado") = 1
+                cab.Update(dt)
+            End If
+        End Try
+    End Sub
+
 End Class
