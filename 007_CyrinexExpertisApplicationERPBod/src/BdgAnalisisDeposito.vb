@@ -149,7 +149,7 @@ Public Class BdgAnalisisDeposito
                 mFechaHora.Caption = "Fecha Hora"
                 mFechaHora.Width = 125
                 mFechaHora.DefaultValue = Me.clbFechaDesde.Value
-                mFechaHora.FormatString = "dd/MM/yyyy hh:mm"
+                mFechaHora.FormatString = "dd/MM/yyyy HH:mm"
                 Me.Grid.Columns.Add(mFechaHora)
                 'Lote
                 Dim mLoteColumn As New GridEXColumn
@@ -425,6 +425,7 @@ Public Class BdgAnalisisDeposito
                 End If
                 mOleDbConnection = New OleDb.OleDbConnection(mConnString)
                 mOleDbConnection.Open()
+                Try
                 mOleTable = mOleDbConnection.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
                 If mOleTable IsNot Nothing AndAlso mOleTable.Rows.Count > 0 Then
                     Dim mOleDataAdapter As OleDb.OleDbDataAdapter
@@ -490,6 +491,9 @@ Public Class BdgAnalisisDeposito
                         ExpertisApp.GenerateMessage("El excel no tiene datos para importar.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
+                Finally
+                    mOleDbConnection.Close()
+                End Try
                 Me.Cursor = Cursors.Default
             Else
                 ExpertisApp.GenerateMessage("No se han encontrado ficheros excel para importar.", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -526,7 +530,7 @@ Public Class BdgAnalisisDeposito
             'End Proceso
 
             'Refresco el grid para vaciar las filas y que no vuelvan meter otra vez las mismas filas.
-            Me.InitGridAnDep()
+            If Me.MDtAnalisisVar IsNot Nothing Then Me.InitGridAnDep()
             ' Files are moved before the grid is emptied, so a failing move leaves the rows on
             ' screen.
             Me.RecordsState = Cyrinex.Expertis.Engine.UI.RecordsState.Processed
