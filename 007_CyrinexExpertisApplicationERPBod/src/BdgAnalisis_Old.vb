@@ -483,6 +483,10 @@ Public Class BdgAnalisis_Old
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("El análisis es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
+            If IsNothing(Me.FechaAnalisisCmb.Value) OrElse IsDBNull(Me.FechaAnalisisCmb.Value) Then
+                Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("La fecha es obligatoria.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
         End If
 
         'Buscamos la tabla de condiciones correspondiente
