@@ -217,6 +217,8 @@ Public Class BdgCIResultAnalisisDetallada
 
                 Me.Grid.DataSource = dv
                 Me.ConfiguracionGrid()
+            Else
+                Me.Grid.DataSource = Nothing
             End If
         End If
 
