@@ -251,6 +251,10 @@ Partial Public Class BdgParteTrabajoAgrup
             End If
 
             If blnGenerar = True Then
+                If Engine.Global.Length(cbxFecha.Value) = 0 Then
+                    ExpertisApp.GenerateMessage("El {0} es un dato obligatorio para poder generar Analíticas.", MessageBoxButtons.OK, MessageBoxIcon.Warning, lblFecha.Text)
+                    Exit Sub
+                End If
 
 
                 If Not GridLineas.DataSource Is Nothing AndAlso GridLineas.RecordCount > 0 Then
@@ -261,7 +265,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     ' own task call.
                     For Each dr In GridLineas.DataSource.Select("Marca = 1 AND IDAnalisisCabecera IS NULL")
                         Dim data As Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaFinca
-                        data = New Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaFinca(CType(dr("IDParteAgrupadoLinea"), Guid), AdvIDAnalisis.Value, CType(cbxFecha.Value, Date), CType(dr("IDFinca"), Guid))
+                        data = New Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaFinca(CType(dr("IDParteAgrupadoLinea"), Guid), AdvIDAnalisis.Value & String.Empty, CType(cbxFecha.Value, Date), CType(dr("IDFinca"), Guid))
                         ExpertisApp.ExecuteTask(Of Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaFinca)(AddressOf Business.Bodega.ObraParteAgrupado.GenerarAnaliticaFinca, data)
                     Next
 
@@ -275,7 +279,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     ' IDAnalisisCabecera. Rows that already have an analysis are skipped.
                     For Each drObs In GrdObservatorios.DataSource.Select("Marca = 1 AND IDAnalisisCabecera IS NULL")
 
-                        data = New Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaObservatorio(CType(drObs("IDParteAgrupadoObservatorio"), Guid), AdvIDAnalisis.Value, CType(cbxFecha.Value, Date), drObs("IDObservatorio"))
+                        data = New Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaObservatorio(CType(drObs("IDParteAgrupadoObservatorio"), Guid), AdvIDAnalisis.Value & String.Empty, CType(cbxFecha.Value, Date), drObs("IDObservatorio"))
 
                         ExpertisApp.ExecuteTask(Of Business.Bodega.ObraParteAgrupado.DataGenerarAnaliticaObservatorio)(AddressOf Business.Bodega.ObraParteAgrupado.GenerarAnaliticaObservatorio, data)
                     Next

@@ -161,6 +161,24 @@
         End Try
     End Sub
 
+    ''' <summary>"Generar Analítica" with the report's date emptied asks for the date and gives the marked vineyard no analysis.</summary>
+    <Test()> Public Sub GenerarAnaliticaSinFechaPideLaFecha()
+        Dim linea As New Guid("00700000-0000-0000-0000-0000000000b2")
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("OPARTRAGEN"), SimpleMnto)
+        Dim lineas As New ObraParteAgrupadoLinea
+        Try
+            form.NavigateToPrimaryKey(New Object() {New Guid("00700000-0000-0000-0000-0000000000b1")})
+            Application.DoEvents()
+            Pantallas.Control(Of AdvSearch)(form, "AdvIDAnalisis").Value = "AN007"
+            Pantallas.Control(Of CalendarBox)(form, "cbxFecha").Value = DBNull.Value
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Generar Analítica", Function(f As Form, t As String) DialogResult.OK)
+            StringAssert.Contains("es un dato obligatorio para poder generar Analíticas", textos.Last())
+            Assert.AreEqual(0, Length(lineas.SelOnPrimaryKey(linea).Rows(0)("IDAnalisisCabecera")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     ''' <summary>A crew's total hours are shared equally by its operators (8 hours, two operators: 4 each).</summary>
     <Test()> Public Sub CuadrillaRepartePorIgualSusHorasTotales()
         Dim id As Guid = Guid.NewGuid
