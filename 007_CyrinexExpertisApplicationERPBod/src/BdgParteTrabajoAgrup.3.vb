@@ -54,7 +54,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     ' action again does not create a second analysis for a plot that already
                     ' has one.
                     For Each dr As DataRow In Me.GridLineas.DataSource.Select("Marca = 1 AND IDAnalisisCabecera IS NULL")
-                        Dim ndData As New ObraParteAgrupado.DataGenerarAnaliticaFinca(CType(dr("IDParteAgrupadoLinea"), Guid), CType(Me.AdvIDAnalisis.Value, String), CType(cbxFecha.Value, Date), CType(dr("IDFinca"), Guid))
+                        Dim ndData As New ObraParteAgrupado.DataGenerarAnaliticaFinca(CType(dr("IDParteAgrupadoLinea"), Guid), Me.AdvIDAnalisis.Value & String.Empty, CType(cbxFecha.Value, Date), CType(dr("IDFinca"), Guid))
                         ExpertisApp.ExecuteTask(Of ObraParteAgrupado.DataGenerarAnaliticaFinca)(AddressOf ObraParteAgrupado.GenerarAnaliticaFinca, ndData)
                     Next
                 End If
@@ -63,7 +63,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     ' Monitoring stations follow the same rule as plot lines: marked and not
                     ' yet analysed.
                     For Each dr As DataRow In Me.GrdObservatorios.DataSource.Select("Marca = 1 AND IDAnalisisCabecera IS NULL")
-                        Dim ndData As New ObraParteAgrupado.DataGenerarAnaliticaObservatorio(CType(dr("IDParteAgrupadoObservatorio"), Guid), CType(Me.AdvIDAnalisis.Value, String), CType(cbxFecha.Value, Date), CType(dr("IDObservatorio"), String))
+                        Dim ndData As New ObraParteAgrupado.DataGenerarAnaliticaObservatorio(CType(dr("IDParteAgrupadoObservatorio"), Guid), Me.AdvIDAnalisis.Value & String.Empty, CType(cbxFecha.Value, Date), CType(dr("IDObservatorio"), String))
                         ExpertisApp.ExecuteTask(Of ObraParteAgrupado.DataGenerarAnaliticaObservatorio)(AddressOf ObraParteAgrupado.GenerarAnaliticaObservatorio, ndData)
                     Next
                 End If
