@@ -123,7 +123,7 @@ Partial Public Class BdgParteTrabajoAgrup
     ''' leave 1 and the check fails.
     ''' </summary>
     Private Function ValidarDatosLotes() As Boolean
-        Dim total As Double = CDbl(GridMateriales.GetTotal(GridMateriales.Columns("Cantidad"), Janus.Windows.GridEX.AggregateFunction.Sum, _
+        Dim total As Decimal = CDec(GridMateriales.GetTotal(GridMateriales.Columns("Cantidad"), Janus.Windows.GridEX.AggregateFunction.Sum, _
         New Janus.Windows.GridEX.GridEXFilterCondition(GridMateriales.Columns("GestionStockPorLotes"), Janus.Windows.GridEX.ConditionOperator.Equal, 1)))
 
         ' If there are no lot-managed lines, there is nothing to check. Lot-managed quantities
@@ -145,7 +145,7 @@ Partial Public Class BdgParteTrabajoAgrup
                 Continue For
             End If
             ' Assigned, not accumulated, so each line is checked on its own.
-            total = CDbl(dr.Item("Cantidad"))
+            total = CDec(dr.Item("Cantidad"))
             Dim DRloteS() As DataRow
             Dim drLote As DataRow
             Dim dFilMat As Filter = New Filter
@@ -155,7 +155,7 @@ Partial Public Class BdgParteTrabajoAgrup
             ' the sum.
             DRloteS = mLotesMaterialNeededData.Data.Select(dFilMat.Compose(New AdoFilterComposer))
             For Each drLote In DRloteS
-                total -= drLote.Item("QInterna")
+                total -= CDec(drLote.Item("QInterna"))
             Next
             If total <> 0 Then
                 Return False
@@ -247,6 +247,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     AddHandler ParteAgrupadoLoteUser.RecordsDeleted, AddressOf UserDialogRecordsDeleted
                     ParteAgrupadoLoteUser.ShowDialog()
                     RemoveHandler ParteAgrupadoLoteUser.RecordsDeleted, AddressOf UserDialogRecordsDeleted
+                    ParteAgrupadoLoteUser.Dispose()
                 ElseIf Me.GridMateriales.AllowAddNew Then
 
                     SelGridMat.Col = 0
@@ -307,8 +308,8 @@ Partial Public Class BdgParteTrabajoAgrup
 
     ''' <summary>
     ''' Fills the derived manure values from the measured ones. G, AZ and DE are read, and -1 marks
-    ''' a value as absent, so a measured value of exactly -1 counts as missing. Rows is walked
-    ''' directly, so the DefaultView row filter does not limit which rows are read or written.
+    ''' a value as absent, so a measured value of exactly -1 counts as missing. Only rows that
+    ''' pass the DefaultView row filter are read or written.
     ''' </summary>
     Private Sub grdVariables_CellEdited(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles grdVariables.CellEdited
         Dim Est As Double
@@ -323,7 +324,7 @@ Partial Public Class BdgParteTrabajoAgrup
 
                 DTDatosObraC = CType(grdVariables.DataSource, DataTable)
 
-                For Each rowx As DataRow In DTDatosObraC.Rows
+                For Each rowx As DataRow In DTDatosObraC.Select(DTDatosObraC.DefaultView.RowFilter)
 
                     ' Option Compare Text makes these IDVariable matches case-insensitive.
                     If rowx.Item("IDVariable") = "G" AndAlso Length(rowx.Item("Valor")) > 0 Then
@@ -341,7 +342,7 @@ Partial Public Class BdgParteTrabajoAgrup
                 ' and G, and ENR needs EST and AZ.
                 If dCVol <> -1 Then
                     'MV- masa de volumen estercolero
-                    For Each rowx As DataRow In DTDatosObraC.Rows
+                    For Each rowx As DataRow In DTDatosObraC.Select(DTDatosObraC.DefaultView.RowFilter)
                         If rowx.Item("IDVariable") = "MV" Then
                             ' For example, DE = 1.05 gives 1.05 / 1.0018 = 1.04811..., which
                             ' rounds to MV = 1.048. If no MV row exists, Mv stays 0 and EST below
@@ -353,7 +354,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     Next
                     'EST-estiércol  
                     If dCObsJ <> -1 Then
-                        For Each rowx As DataRow In DTDatosObraC.Rows
+                        For Each rowx As DataRow In DTDatosObraC.Select(DTDatosObraC.DefaultView.RowFilter)
                             If rowx.Item("IDVariable") = "EST" Then
                                 ' For example, Mv = 1.048 and G = 10 give 2714.1104 - 2.6 + 36.4 -
                                 ' 2584.2 = 163.7104, which rounds to 163.71. Every row with
@@ -364,7 +365,7 @@ Partial Public Class BdgParteTrabajoAgrup
                         Next
                         'ENR
                         If dCObsRaza <> -1 Then
-                            For Each rowx As DataRow In DTDatosObraC.Rows
+                            For Each rowx As DataRow In DTDatosObraC.Select(DTDatosObraC.DefaultView.RowFilter)
                                 If rowx.Item("IDVariable") = "ENR" Then
                                     ' For example, EST = 163.71 and AZ = 20 give ENR = 143.71. If
                                     ' no EST row exists, Est is 0 here.
