@@ -84,7 +84,9 @@ Public Class FrmSelFicheroImportar
     End Sub
 
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
-        Dim Filas() As DataRow = CType(GrdFicheros.DataSource, DataTable).Select("Check = 1")
+        Dim Dt As DataTable = CType(GrdFicheros.DataSource, DataTable)
+        Dim Filas() As DataRow = New DataRow() {}
+        If Not Dt Is Nothing Then Filas = Dt.Select("Check = 1")
         ' Only exactly one checked row closes the dialog with OK.
         If Filas.Length = 1 Then
             Me.DialogResult = DialogResult.OK
