@@ -251,6 +251,7 @@ Partial Public Class BdgCuadernoCampoEstatal
                         End If
                     End If
                 End If
+                frm.Dispose()
             End If
         End If
     End Sub
@@ -385,9 +386,10 @@ Partial Public Class BdgCuadernoCampoEstatal
 
         ' The cell is written only when the edited text differs, so closing the dialog without a
         ' change leaves the cell untouched.
-        If ((Me.GridFitoParcela.GetValue("Texto") & String.Empty) <> form.Texto) Then
+        If Not String.Equals(Me.GridFitoParcela.GetValue("Texto") & String.Empty, form.Texto, System.StringComparison.Ordinal) Then
             Me.GridFitoParcela.SetValue("Texto", form.Texto)
         End If
+        form.Dispose()
     End Sub
 
     Private Sub GridFitoParcela_EditingCell(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles GridFitoParcela.EditingCell
@@ -428,9 +430,10 @@ Partial Public Class BdgCuadernoCampoEstatal
         form.ShowDialog()
 
         ' The cell is written only when the edited text differs from the current value.
-        If ((Me.GridParcelaAsesorada.GetValue("Texto") & String.Empty) <> form.Texto) Then
+        If Not String.Equals(Me.GridParcelaAsesorada.GetValue("Texto") & String.Empty, form.Texto, System.StringComparison.Ordinal) Then
             Me.GridParcelaAsesorada.SetValue("Texto", form.Texto)
         End If
+        form.Dispose()
     End Sub
     Private Sub GridParcelaAsesorada_EditingCell(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles GridParcelaAsesorada.EditingCell
         With GridParcelaAsesorada
