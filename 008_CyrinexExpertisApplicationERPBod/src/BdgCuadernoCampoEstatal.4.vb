@@ -75,9 +75,10 @@ Partial Public Class BdgCuadernoCampoEstatal
 
         ' The cell is written only when the edited text differs from what it holds, so closing the
         ' dialog with the text unchanged leaves the cell untouched.
-        If (Me.GridAnalisisFitosanitarios.GetValue("DescLaboratorio") & String.Empty <> frm.Texto) Then
+        If Not String.Equals(Me.GridAnalisisFitosanitarios.GetValue("DescLaboratorio") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
             Me.GridAnalisisFitosanitarios.SetValue("DescLaboratorio", frm.Texto)
         End If
+        frm.Dispose()
     End Sub
 
     Public Sub CargarTextoSustanciasActivas(ByVal strTexto As String)
@@ -86,9 +87,10 @@ Partial Public Class BdgCuadernoCampoEstatal
         frm.Texto = strTexto
         frm.ShowDialog()
 
-        If (Me.GridAnalisisFitosanitarios.GetValue("DescSustanciasDetectadas") & String.Empty <> frm.Texto) Then
+        If Not String.Equals(Me.GridAnalisisFitosanitarios.GetValue("DescSustanciasDetectadas") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
             Me.GridAnalisisFitosanitarios.SetValue("DescSustanciasDetectadas", frm.Texto)
         End If
+        frm.Dispose()
     End Sub
 
 #End Region
@@ -142,9 +144,10 @@ Partial Public Class BdgCuadernoCampoEstatal
         frm.Texto = strTexto
         frm.ShowDialog()
 
-        If (Me.GridFertilizacion.GetValue("Texto") & String.Empty <> frm.Texto) Then
+        If Not String.Equals(Me.GridFertilizacion.GetValue("Texto") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
             Me.GridFertilizacion.SetValue("Texto", frm.Texto)
         End If
+        frm.Dispose()
 
     End Sub
 #End Region
