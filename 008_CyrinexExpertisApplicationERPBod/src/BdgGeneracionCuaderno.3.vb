@@ -177,6 +177,10 @@ Partial Public Class BdgGeneracionCuaderno
                 ExpertisApp.GenerateMessage("No se ha seleccionado ningún Análisis", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
+            If FrmVolcar.Ventas AndAlso (DtAnalVentas Is Nothing OrElse DtAnalVentas.Rows.Count = 0) Then
+                ExpertisApp.GenerateMessage("No se ha seleccionado ninguna Venta", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             Dim LstVentasSinFinSinFecha As List(Of Integer)
             ' Blocking check. Whatever button is pressed on this message, the action ends.
             If FrmVolcar.Ventas Then
@@ -255,7 +259,7 @@ Partial Public Class BdgGeneracionCuaderno
         Me.Filtros1.Commands.Clear()
         FiltrosPrograma = ExpertisApp.ExecuteTask(Of Guid, BdgFiltroCISuperior.FiltroSuperiorInfo())( _
             AddressOf BdgFiltroCISuperior.CargarFiltros, Me.ProgramInfo.ProgramID)
-        ' With no saved filters, the delete command keeps the disabled state set in
+        ' With no saved filters, the delete command is disabled, as in
         ' LoadConfigToolbar.
         If Not Me.FiltrosPrograma Is Nothing AndAlso Me.FiltrosPrograma.Length > 0 Then
             For Each Filtro As BdgFiltroCISuperior.FiltroSuperiorInfo In Me.FiltrosPrograma
@@ -270,6 +274,8 @@ Partial Public Class BdgGeneracionCuaderno
             Next
             ' Delete is enabled only once at least one saved filter is listed.
             Me.DeleteFiltros1.Enabled = Janus.Windows.UI.InheritableBoolean.True
+        Else
+            Me.DeleteFiltros1.Enabled = Janus.Windows.UI.InheritableBoolean.False
         End If
     End Sub
 
