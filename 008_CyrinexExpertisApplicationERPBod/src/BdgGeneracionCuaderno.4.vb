@@ -117,8 +117,8 @@ Partial Public Class BdgGeneracionCuaderno
             FiltroAvanzadoInfo.IDFiltro = objFiltro.IDFiltro
 
 
-            ' Each side criterion is written only when its text box has text; an empty box leaves
-            ' the matching Filtro1 to Filtro4 as they already are on FiltroAvanzadoInfo.
+            ' Each side criterion is written only when its text box has text; an empty box clears
+            ' the matching Filtro1 to Filtro4 on FiltroAvanzadoInfo.
             If Length(txtCriterioFinca.Text) > 0 Then
                 fc1 = New BdgFiltroCISuperior.ConfigFiltroSuperior
                 fc1.strWhere = txtCriterioFinca.Text
@@ -127,6 +127,8 @@ Partial Public Class BdgGeneracionCuaderno
                 ' restore.
                 fc1.strOperador = Nz(cmbOperadorFinca.Value, -1)
                 FiltroAvanzadoInfo.Filtro1 = fc1
+            Else
+                FiltroAvanzadoInfo.Filtro1 = Nothing
             End If
             If Length(txtCriterioObra.Text) > 0 Then
                 fc2 = New BdgFiltroCISuperior.ConfigFiltroSuperior
@@ -134,6 +136,8 @@ Partial Public Class BdgGeneracionCuaderno
                 fc2.blnIN = chkObra.Checked
                 fc2.strOperador = Nz(cmbOperadorObra.Value, -1)
                 FiltroAvanzadoInfo.Filtro2 = fc2
+            Else
+                FiltroAvanzadoInfo.Filtro2 = Nothing
             End If
             If Length(txtCriterioOperario.Text) > 0 Then
                 fc3 = New BdgFiltroCISuperior.ConfigFiltroSuperior
@@ -141,6 +145,8 @@ Partial Public Class BdgGeneracionCuaderno
                 fc3.blnIN = chkOperario.Checked
                 fc3.strOperador = Nz(cmbOperadorOperario.Value, -1)
                 FiltroAvanzadoInfo.Filtro3 = fc3
+            Else
+                FiltroAvanzadoInfo.Filtro3 = Nothing
             End If
             If Length(txtCriterioCentro.Text) > 0 Then
                 fc4 = New BdgFiltroCISuperior.ConfigFiltroSuperior
@@ -148,6 +154,8 @@ Partial Public Class BdgGeneracionCuaderno
                 fc4.blnIN = chkCentro.Checked
                 fc4.strOperador = Nz(cmbOperadorCentro.Value, -1)
                 FiltroAvanzadoInfo.Filtro4 = fc4
+            Else
+                FiltroAvanzadoInfo.Filtro4 = Nothing
             End If
 
 
