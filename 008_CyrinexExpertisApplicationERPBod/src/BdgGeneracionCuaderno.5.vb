@@ -28,7 +28,7 @@ Partial Public Class BdgGeneracionCuaderno
 	End Sub
 
 	Protected Overridable Sub AbrirOperarioDesdeOperario()
-		AbrirOperario(Nz(GridOperarios.GetValue("IDOperario"), 0))
+		AbrirOperario(GridOperarios.GetValue("IDOperario") & String.Empty)
 	End Sub
 
 	Protected Overridable Sub AbrirParteAgrupadoDesdeOperario()
@@ -55,7 +55,7 @@ Partial Public Class BdgGeneracionCuaderno
 	End Sub
 
 	Protected Overridable Sub AbrirCentroDesdeCentros()
-		AbrirCentro(Nz(GridCentros.GetValue("IDCentro"), 0))
+		AbrirCentro(GridCentros.GetValue("IDCentro") & String.Empty)
 	End Sub
 
 	Protected Overridable Sub AbrirParteAgrupadoDesdeCentros()
