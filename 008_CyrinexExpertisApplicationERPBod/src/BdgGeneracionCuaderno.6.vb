@@ -163,9 +163,9 @@ Partial Public Class BdgGeneracionCuaderno
 
         mstrWhereConsulta = ExpertisApp.ExecuteTask(Of DataConstruirFiltroEspecial, String)(AddressOf ConstruirFiltroEspecial, dtcConsulta)
 
-        ' Only the advanced condition and the Finca, Obra and Operario criterion boxes are
-        ' tested here. A Centro criterion alone leaves the buttons disabled.
-        If Length(mstrWhereAvanzada) > 0 Or Length(Me.txtCriterioFinca.Text) > 0 Or Length(Me.txtCriterioObra.Text) > 0 Or Length(Me.txtCriterioOperario.Text) > 0 Then
+        ' Only the advanced condition and the Finca, Obra, Operario and Centro criterion boxes
+        ' are tested here.
+        If Length(mstrWhereAvanzada) > 0 Or Length(Me.txtCriterioFinca.Text) > 0 Or Length(Me.txtCriterioObra.Text) > 0 Or Length(Me.txtCriterioOperario.Text) > 0 Or Length(Me.txtCriterioCentro.Text) > 0 Then
             Me.btnAbrirFiltro.Enabled = Janus.Windows.UI.InheritableBoolean.True
             Me.Save1.Enabled = Janus.Windows.UI.InheritableBoolean.True
             Me.DeleteFiltros1.Enabled = Janus.Windows.UI.InheritableBoolean.True
