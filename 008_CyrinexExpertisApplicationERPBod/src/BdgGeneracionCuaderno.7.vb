@@ -136,7 +136,7 @@ Partial Public Class BdgGeneracionCuaderno
         End If
 
         'Apartado de Operario
-        If Length(txtInNotInOperario.Text) > 0 Then
+        If Length(txtCriterioOperario.Text) > 0 Then
             Dim infoOp As New BdgFiltrosCIEmpresaAvanzada.SuperAdvInfo
 
             infoOp.strCriterio = txtCriterioOperario.Text
@@ -151,7 +151,7 @@ Partial Public Class BdgGeneracionCuaderno
         End If
 
         'Apartado de Centro
-        If Length(txtInNotInCentro.Text) > 0 Then
+        If Length(txtCriterioCentro.Text) > 0 Then
             Dim infoOp As New BdgFiltrosCIEmpresaAvanzada.SuperAdvInfo
 
             infoOp.strCriterio = txtCriterioCentro.Text
