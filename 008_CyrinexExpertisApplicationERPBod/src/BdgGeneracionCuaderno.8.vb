@@ -151,13 +151,14 @@ Partial Public Class BdgGeneracionCuaderno
     ''' that with the text it passed in.
     ''' </summary>
     Protected Overridable Function VerSQL(ByVal strTexto As String) As String
-        Dim frm As New FormularioTexto
-        frm.Text = ExpertisApp.Traslate("Editor de texto")
-        frm.Texto = strTexto
-        frm.SoloLectura = True
-        frm.CrearObservaciones = False
-        frm.ShowDialog()
-        Return frm.Texto
+        Using frm As New FormularioTexto
+            frm.Text = ExpertisApp.Traslate("Editor de texto")
+            frm.Texto = strTexto
+            frm.SoloLectura = True
+            frm.CrearObservaciones = False
+            frm.ShowDialog()
+            Return frm.Texto
+        End Using
     End Function
 
     Private Sub GridVentas_AdvSearchSetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.GridAdvSearchFilterEventArgs) Handles GridVentas.AdvSearchSetPredefinedFilter
