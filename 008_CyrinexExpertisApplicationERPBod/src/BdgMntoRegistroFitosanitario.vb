@@ -46,11 +46,12 @@ Public Class BdgMntoRegistroFitosanitario
 
     formularioObservaciones.Texto = strTexto
     formularioObservaciones.ShowDialog()
-    ' Only changed text is written back, so just viewing leaves the row unmodified; Option
-    ' Compare Text makes this comparison ignore case.
-    If (Grid.GetValue("Observaciones") & String.Empty) <> formularioObservaciones.Texto Then
+    ' Only changed text is written back, so just viewing leaves the row unmodified; this
+    ' comparison is ordinal, so a change of letter case counts as a change.
+    If Not String.Equals(Grid.GetValue("Observaciones") & String.Empty, formularioObservaciones.Texto, System.StringComparison.Ordinal) Then
       Grid.SetValue("Observaciones", formularioObservaciones.Texto)
     End If
+    formularioObservaciones.Dispose()
   End Sub
 #End Region
 End Class
