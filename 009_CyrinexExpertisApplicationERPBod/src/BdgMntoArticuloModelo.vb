@@ -73,14 +73,16 @@ Public Class BdgMntoArticuloModelo
             ' These two lookups fetch list identifiers by enum member. Each result is then
             ' used to pick the lines bound to a specific grid drop-down, so check which enum
             ' member feeds which drop-down before changing either line.
-            Dim strCodigoListaClaveProducto As String = UI.ExpertisApp.ExecuteTask(Of SilicieListaCodigos, String)(AddressOf BdgSilicieListaCodigos.GetIdLista, SilicieListaCodigos.SilicieListadoCodigosTiposEnvaseTipoPresentacion)
-            Dim strCodigoListaTipoEnvase As String = UI.ExpertisApp.ExecuteTask(Of SilicieListaCodigos, String)(AddressOf BdgSilicieListaCodigos.GetIdLista, SilicieListaCodigos.SilicieListadoCodigosClavesDeclaracionProducto_SITUACION)
+            Dim strCodigoListaClaveProducto As String = UI.ExpertisApp.ExecuteTask(Of SilicieListaCodigos, String)(AddressOf BdgSilicieListaCodigos.GetIdLista, SilicieListaCodigos.SilicieListadoCodigosClavesDeclaracionProducto_SITUACION)
+            Dim strCodigoListaTipoEnvase As String = UI.ExpertisApp.ExecuteTask(Of SilicieListaCodigos, String)(AddressOf BdgSilicieListaCodigos.GetIdLista, SilicieListaCodigos.SilicieListadoCodigosTiposEnvaseTipoPresentacion)
 
             ' Obtenemos las líneas (filas) que deben estar en la lista
-            Dim dtRowSilicieCodigosLineaProducto As DataTable = (From dw2 As DataRow In dtSilicie Where dw2.IsNull("IDLista") = False AndAlso dw2("IDLista") = strCodigoListaClaveProducto Select dw2).CopyToDataTable
-            ' Same rule as the query above: an empty match for this list makes CopyToDataTable
-            ' throw before either drop-down is bound.
-            Dim dtRowSilicieCodigosLineaTipoEnvase As DataTable = (From dw2 As DataRow In dtSilicie Where dw2.IsNull("IDLista") = False AndAlso dw2("IDLista") = strCodigoListaTipoEnvase Select dw2).CopyToDataTable
+            Dim rowsProducto As IEnumerable(Of DataRow) = From dw2 As DataRow In dtSilicie Where dw2.IsNull("IDLista") = False AndAlso dw2("IDLista") = strCodigoListaClaveProducto Select dw2
+            Dim dtRowSilicieCodigosLineaProducto As DataTable = If(rowsProducto.Any(), rowsProducto.CopyToDataTable, dtSilicie.Clone())
+            ' Same rule as the query above: an empty match for this list binds an empty table
+            ' with the same columns.
+            Dim rowsTipoEnvase As IEnumerable(Of DataRow) = From dw2 As DataRow In dtSilicie Where dw2.IsNull("IDLista") = False AndAlso dw2("IDLista") = strCodigoListaTipoEnvase Select dw2
+            Dim dtRowSilicieCodigosLineaTipoEnvase As DataTable = If(rowsTipoEnvase.Any(), rowsTipoEnvase.CopyToDataTable, dtSilicie.Clone())
 
             ' Suministramos las líneas corrrespondientes al grid
             Me.GridArticulos.DropDowns("DropDownClaveProductoSilicie").SetDataBinding(dtRowSilicieCodigosLineaProducto, String.Empty)
@@ -608,6 +610,7 @@ Public Class BdgMntoArticuloModelo
     ''' </summary>
     Protected Overridable Sub BdgMntoArticuloModelo_FilterCleared(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FilterCleared
         Me.AdvIDModeloFiltro.Value = DBNull.Value
+        Me.AdvIDRegistroFitosanitario.Value = DBNull.Value
         Me.AdvIDArticulo.Value = DBNull.Value
         Me.AdvTipo.Value = DBNull.Value
         Me.AdvFamilia.Value = DBNull.Value

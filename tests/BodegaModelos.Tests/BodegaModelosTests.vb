@@ -190,6 +190,20 @@
         End Try
     End Sub
 
+    ''' <summary>The items grid offers the SILICIE product keys (list A1) in its product key column and the container types (list A9) in its container column.</summary>
+    <Test()> Public Sub ArticulosDeModelosOfrecenClavesYEnvasesSilicie()
+        Dim form As FormBase = DirectCast(Pantallas.Abrir("BDGARTMODELO"), FormBase)
+        Try
+            Dim articulos As Cyrinex.Expertis.Engine.UI.Grid = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridArticulos")
+            Dim claves As DataTable = DirectCast(DirectCast(articulos.DropDowns("DropDownClaveProductoSilicie"), Janus.Windows.GridEX.GridEX).DataSource, DataTable)
+            Dim envases As DataTable = DirectCast(DirectCast(articulos.DropDowns("DropDownTipoEnvaseSilicie"), Janus.Windows.GridEX.GridEX).DataSource, DataTable)
+            CollectionAssert.AreEquivalent({"V1", "V2"}, From r As DataRow In claves.Rows Select CStr(r("IDCodigo")))
+            CollectionAssert.AreEquivalent({"BO", "GR"}, From r As DataRow In envases.Rows Select CStr(r("IDCodigo")))
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     ''' <summary>A register's book goes to Outlook as the PDF of the current declaration, printed through the report stand-in; the file is removed once attached.</summary>
     <Test()> Public Sub ElLibroDeUnRegistroSeEnviaEnPdfAOutlook()
         Dim outlook As New Microsoft.Office.Interop.Outlook.Application
