@@ -25,7 +25,7 @@ Partial Public Class BdgMntoDeclaracion
     ''' limited to the types picked in the dialog. Cancelling the dialog loads nothing.
     ''' </summary>
     Protected Overridable Sub AccionCargarMovimientos()
-        Dim frm As New frmCargarMovimientos
+        Using frm As New frmCargarMovimientos
         frm.IDModelo = CStr(Me.CurrentRow("IDModelo"))
         If frm.ShowDialog() = DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
@@ -43,6 +43,7 @@ Partial Public Class BdgMntoDeclaracion
             ' The form is requeried so the lines just loaded appear in the grids.
             Me.Requery.InvokeOnClick()
         End If
+        End Using
     End Sub
 
     Protected Overridable Sub AccionEnviarPDF()
