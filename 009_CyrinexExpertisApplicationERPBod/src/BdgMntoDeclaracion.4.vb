@@ -93,8 +93,7 @@ Partial Public Class BdgMntoDeclaracion
                 lblDeclaracionAnterior.Visible = True
                 AdvIDDeclaracionAnterior.Visible = True
             ' Processes and oenological practices share the RegProcesoPractica tab and grid. Here
-            ' the two differ in the SetProceso column set caption and in the grid view: only this
-            ' branch assigns a view.
+            ' the two differ only in the SetProceso column set caption.
             Case cnALIAS_MODELO_PROC_ELABORACION
                 GridModeloRegProcesoPractica.ViewName = "vBdgDeclaracionLineaRegProcesoPractica"
                 PrepararTabClasificacion(TbcModelos.TabPages("RegProcesoPractica"))
@@ -105,6 +104,7 @@ Partial Public Class BdgMntoDeclaracion
                 PrepararTabClasificacion(TbcModelos.TabPages("RegMovProductos"))
                 Me.FilterCriteria = New FilterItem("IDClasificacionModelo", enumBdgClasificacionModelo.RegistroMovimientos)
             Case cnALIAS_MODELO_PRACT_ENOLOGICAS
+                GridModeloRegProcesoPractica.ViewName = "vBdgDeclaracionLineaRegProcesoPractica"
                 PrepararTabClasificacion(TbcModelos.TabPages("RegProcesoPractica"))
                 Me.FilterCriteria = New FilterItem("IDClasificacionModelo", enumBdgClasificacionModelo.PracticasEnologicas)
                 GridModeloRegProcesoPractica.RootTable.ColumnSets.Item("SetProceso").Caption = cnCAPTION_PRACTICA
