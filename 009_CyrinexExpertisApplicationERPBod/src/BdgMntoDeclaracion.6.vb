@@ -28,9 +28,9 @@ Partial Public Class BdgMntoDeclaracion
 #Region "Grid de Modelo INFOVI"
 
     Protected Overridable Sub AccionAbrirArticuloINFOVI()
-        ' CStr is applied to the raw cell here, without the String.Empty guard used in the
-        ' bottling grid, so an empty IDArticulo cell reaches CStr as DBNull.
-        AccionAbrirArticulo(CStr(Me.GridModeloINFOVI.GetValue("IDArticulo")))
+        ' String.Empty is appended as in the bottling grid, so an empty IDArticulo cell
+        ' passes an empty code to CStr.
+        AccionAbrirArticulo(CStr(Me.GridModeloINFOVI.GetValue("IDArticulo") & String.Empty))
     End Sub
 
     Protected Overridable Sub AccionAbrirDAAINFOVI()
@@ -244,9 +244,10 @@ Partial Public Class BdgMntoDeclaracion
 
                 ' The value is written back only when the text differs, so closing the form
                 ' unchanged does not modify the row.
-                If Me.GridModeloRegEmbotellado.GetValue("TextoLinea") & String.Empty <> objForm.Texto Then
+                If Not String.Equals(Me.GridModeloRegEmbotellado.GetValue("TextoLinea") & String.Empty, objForm.Texto, System.StringComparison.Ordinal) Then
                     Me.GridModeloRegEmbotellado.SetValue("TextoLinea", objForm.Texto)
                 End If
+                objForm.Dispose()
         End Select
 
     End Sub
@@ -313,17 +314,17 @@ Partial Public Class BdgMntoDeclaracion
     End Sub
 
     Protected Overridable Sub AccionAbrirArticuloOrigenRegProcesoPractica()
-        AccionAbrirArticulo(CStr(Me.GridModeloRegProcesoPractica.GetValue("IDArticuloOrigen")))
+        AccionAbrirArticulo(CStr(Me.GridModeloRegProcesoPractica.GetValue("IDArticuloOrigen") & String.Empty))
     End Sub
 
     Protected Overridable Sub AccionAbrirArticuloDestinoRegProcesoPractica()
-        AccionAbrirArticulo(CStr(Me.GridModeloRegProcesoPractica.GetValue("IDArticuloDestino")))
+        AccionAbrirArticulo(CStr(Me.GridModeloRegProcesoPractica.GetValue("IDArticuloDestino") & String.Empty))
     End Sub
 
     Protected Overridable Sub AccionAbrirArticuloEnologicoRegProcesoPractica()
         ' The oenological item is read from IDArticuloIncorporado, the column for the product
         ' added in the process.
-        AccionAbrirArticulo(CStr(Me.GridModeloRegProcesoPractica.GetValue("IDArticuloIncorporado")))
+        AccionAbrirArticulo(CStr(Me.GridModeloRegProcesoPractica.GetValue("IDArticuloIncorporado") & String.Empty))
     End Sub
 
 #End Region
