@@ -70,7 +70,7 @@ Partial Public Class BdgMntoDeclaracion
 
 #Region " Abrir formularios "
     Protected Overridable Sub AccionAbrirArticuloRegEntradasSalidasVino()
-        AccionAbrirArticulo(GridModeloRegEntradasSalidasVino.GetValue("IDArticulo"))
+        AccionAbrirArticulo(GridModeloRegEntradasSalidasVino.GetValue("IDArticulo") & String.Empty)
     End Sub
 
     Protected Overridable Sub AccionAbrirDAARegEntradasSalidasVino()
@@ -132,7 +132,7 @@ Partial Public Class BdgMntoDeclaracion
 #End Region
 
     Protected Overridable Sub GridModeloRegEntradasSalidasVino_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridModeloRegEntradasSalidasVino.GotFocus
-        Me.LoadDefaultValuesRegMvtoProducto()
+        Me.LoadDefaultValuesRegEntradasSalidasVino()
     End Sub
 
     Protected Overridable Sub LoadDefaultValuesRegEntradasSalidasVino()
@@ -164,9 +164,10 @@ Partial Public Class BdgMntoDeclaracion
                     .ShowDialog()
                     ' The value is written back only when the text actually changed, so closing
                     ' the dialog unchanged leaves the cell untouched.
-                    If (GridModeloRegEntradasSalidasVino.GetValue("TextoLinea") & String.Empty) <> .Texto Then
+                    If Not String.Equals(GridModeloRegEntradasSalidasVino.GetValue("TextoLinea") & String.Empty, .Texto, System.StringComparison.Ordinal) Then
                         GridModeloRegEntradasSalidasVino.SetValue("TextoLinea", .Texto)
                     End If
+                    .Dispose()
                 End With
         End Select
     End Sub
