@@ -85,7 +85,7 @@ Public Class BdgMntoSilicieTipoArticulo
     Protected Overridable Sub BdgMntoSilicieTipoArticulo_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles MyBase.QueryExecuting
 
         'Se filtran solo los registros correspondientes al valor indicado en el Adv.
-        e.Filter.Add("IDAlmacen", FilterOperator.Equal, Me.AdvIDTipo.Value, FilterType.Numeric)
+        e.Filter.Add("IDTipo", FilterOperator.Equal, Me.AdvIDTipo.Value, FilterType.String)
 
     End Sub
 

@@ -58,6 +58,19 @@
         GuardaCodigo("BDGSILTART", "tbMaestroTipoArticulo", "IDTipo", "S066TP", "ClaveProductoSilicie", "V2")
     End Sub
 
+    ''' <summary>An article type picked in the filter lists that type only.</summary>
+    <Test()> Public Sub TiposDeArticuloSilicieFiltranPorElTipoElegido()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("BDGSILTART"), CIMnto)
+        Try
+            Pantallas.Campo(Of AdvSearch)(form, "AdvIDTipo").Value = "S066TP"
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Application.DoEvents()
+            CollectionAssert.AreEqual({"S066TP"}, Pantallas.Columna(form.Grid, "IDTipo"))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub TiposDeClienteSilicieGuardanSuTipoDeDocumento()
         GuardaCodigo("BDGSILTCLI", "tbMaestroTipoCliente", "IDTipoCliente", "S066TC", "TipoDocumentoIdentSilicie", "OTR")
     End Sub
