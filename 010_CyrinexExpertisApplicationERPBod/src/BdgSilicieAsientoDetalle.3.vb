@@ -117,7 +117,7 @@ Partial Public Class BdgSilicieAsientoDetalle
                     mFormularioPadre.TryDataBinding(txtRepercusionNumeroDocumentoIdentificativo, New System.Windows.Forms.Binding("Text", mFormularioPadre, "REP_NUMDocumentoIdent", True))
                     mFormularioPadre.TryDataBinding(txtRepercusionRazonSocial, New System.Windows.Forms.Binding("Text", mFormularioPadre, "REP_RazonSocial", True))
 
-                    mFormularioPadre.TryDataBinding(advArticulo, New System.Windows.Forms.Binding("Text", mFormularioPadre, "AdvArticulo", True))
+                    mFormularioPadre.TryDataBinding(advArticulo, New System.Windows.Forms.Binding("Text", mFormularioPadre, "IdArticulo", True))
                     mFormularioPadre.TryDataBinding(TxtEpigrafe1, New System.Windows.Forms.Binding("Text", mFormularioPadre, "Epigrafe", True))
                     mFormularioPadre.TryDataBinding(AdvCodigoEpigrafe1, New System.Windows.Forms.Binding("Text", mFormularioPadre, "CodigoEpigrafe", True))
                     mFormularioPadre.TryDataBinding(cboClave1, New System.Windows.Forms.Binding("Value", mFormularioPadre, "ClaveProducto", True))
