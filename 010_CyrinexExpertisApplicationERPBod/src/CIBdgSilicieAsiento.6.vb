@@ -299,9 +299,12 @@ Partial Public Class CIBdgSilicieAsiento
         If File.Exists(slvPath) Then
           Dim stm As StreamReader
           stm = New StreamReader(slvPath)
-          Dim strMostrarOcultarTotales As String = stm.ReadLine
-          PredeterminarMostrarOcultarTotales(strMostrarOcultarTotales)
-          stm.Close()
+          Try
+            Dim strMostrarOcultarTotales As String = stm.ReadLine
+            PredeterminarMostrarOcultarTotales(strMostrarOcultarTotales)
+          Finally
+            stm.Close()
+          End Try
         End If
         mblnSizeConfigured = True
       End If
