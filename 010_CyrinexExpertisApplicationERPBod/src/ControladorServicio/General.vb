@@ -36,7 +36,7 @@ Namespace ControladorServicio
 				Dim propiedadsalida As PropertyInfo = ObtenerPropiedad(salida, propiedadOrigen.Name)
 
 				' Si es Nothing no existe y continuamos
-				If propiedadsalida Is Nothing Then Continue For
+				If propiedadsalida Is Nothing OrElse propiedadsalida.ReflectedType IsNot salida.GetType() Then Continue For
 
 				' Value types and strings are assigned as they are, so the source must already
 				' hold a type the target accepts. Other classes are converted recursively.
@@ -57,7 +57,8 @@ Namespace ControladorServicio
                             ' value's type name is chosen. Only the short name is compared, so a
                             ' source type from another namespace still matches.
                             Dim nombreTipoOrigen = valor.GetType.Name
-                            Dim atributos() As Object = propiedadsalida.GetCustomAttributes(False)
+                            Dim atributos() As Object = propiedadsalida.GetCustomAttributes(GetType(XmlElementAttribute), False)
+                            nulo = Nothing
                             For Each att As XmlElementAttribute In atributos
                                 If TypeOf att Is XmlElementAttribute AndAlso _
                                     att.Type.Name = nombreTipoOrigen Then
@@ -104,11 +105,17 @@ Namespace ControladorServicio
 				Else
 					' Es un array
 					Dim destino = Array.CreateInstance(propiedadsalida.PropertyType.GetElementType, CType(valor, Array).Length)
-					' Fills a new array of the same length, converting each element to the
+					' Fills a new array of the same length, converting each class element to the
 					' target's element type.
 					For i As Integer = 0 To CType(valor, Array).Length - 1
-						Dim dats = Convertir(CType(valor, Array).GetValue(i), propiedadsalida.PropertyType.GetElementType)
-						destino.SetValue(dats, i)
+						Dim elemento = CType(valor, Array).GetValue(i)
+						Dim tipoElemento = propiedadsalida.PropertyType.GetElementType
+						If elemento Is Nothing OrElse tipoElemento.IsValueType OrElse tipoElemento Is GetType(String) Then
+							destino.SetValue(elemento, i)
+						Else
+							Dim dats = Convertir(elemento, tipoElemento)
+							destino.SetValue(dats, i)
+						End If
 					Next
 					propiedadsalida.SetValue(salida, destino, Nothing)
 				End If
@@ -124,7 +131,7 @@ Namespace ControladorServicio
 		''' </summary>
 		Private Shared Function ObtenerPropiedad(ByVal obj As Object, ByVal name As String) As PropertyInfo
 			' An exact name match among the object's own properties wins. Otherwise, non-array
-			' class-typed properties are searched recursively, and an instance is created when one
+			' class-typed properties other than String are searched recursively, and an instance is created when one
 			' is Nothing so its type can still be inspected. The first match found is returned.
 			Dim propiedades() As PropertyInfo = obj.GetType.GetProperties()
 			Dim salida As PropertyInfo = Nothing
@@ -139,7 +146,7 @@ Namespace ControladorServicio
 
 				For Each prop As PropertyInfo In propiedades
 					If Not prop.PropertyType.IsArray AndAlso _
-						prop.PropertyType.IsClass Then
+						prop.PropertyType.IsClass AndAlso prop.PropertyType IsNot GetType(String) Then
 						Dim objanterior = prop.GetValue(obj, Nothing)
 						If objanterior Is Nothing Then
 							objanterior = Activator.CreateInstance(prop.PropertyType)
