@@ -93,7 +93,7 @@ Public Module GeneralSilicie
             If ex.InnerException Is Nothing Then
                 Return ex.InnerException.Message
             Else
-                Return ex.InnerException.Message & Environment.NewLine & ex.InnerException.StackTrace & _
+                Return ex.Message & Environment.NewLine & ex.StackTrace & _
                                Environment.NewLine & GetExceptionMessage(ex.InnerException)
             End If
         End If
@@ -341,10 +341,10 @@ Public Module GeneralSilicie
         Dim idLista As String = ExpertisApp.ExecuteTask(Of SilicieListaCodigos, String) _
             (AddressOf BdgSilicieListaCodigos.GetIdLista, tipoLista)
 
-        ' CopyToDataTable throws InvalidOperationException when no row matches, so a list with
-        ' no codes for tipoLista fails here rather than returning an empty table. Rows with a
+        ' A list with no codes for tipoLista gives an empty table with the same columns. Rows with a
         ' null IDLista are skipped. Under Option Compare Text the match ignores case.
-        ldTabla = listaCodigos.AsEnumerable().Where(Function(dr) IIf((Not dr.IsNull("IDLista")) AndAlso dr("IDLista") = idLista, True, False)).Select(Function(dr) dr).CopyToDataTable
+        Dim filas As IEnumerable(Of DataRow) = listaCodigos.AsEnumerable().Where(Function(dr) IIf((Not dr.IsNull("IDLista")) AndAlso dr("IDLista") = idLista, True, False)).Select(Function(dr) dr)
+        ldTabla = If(filas.Any(), filas.CopyToDataTable, listaCodigos.Clone())
         Return ldTabla
     End Function
     Sub FormatearEntornoPruebas(labelName As Label)

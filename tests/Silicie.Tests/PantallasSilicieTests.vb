@@ -87,6 +87,24 @@
         GuardaCodigo("BDGSILTOPE", "tbBdgTipoOperacion", "IDTipoOperacion", "S066OP", "TipoMovimientoMermaSilicie", "A02")
     End Sub
 
+    ''' <summary>With no codes in the operation types list (A5), the screen still opens and its drop-down offers none.</summary>
+    <Test()> Public Sub TiposDeOperacionSilicieAbrenConUnaListaSinCodigos()
+        Dim lineas As New BdgSilicieListaCodigosLinea
+        Dim guardadas As DataTable = lineas.Filter(New StringFilterItem("IDLista", "A5"))
+        Dim restaurar As DataTable = guardadas.Clone()
+        For Each r As DataRow In guardadas.Rows
+            restaurar.Rows.Add(r.ItemArray)
+        Next
+        lineas.Delete(guardadas)
+        Try
+            Dim form As CIMnto = Consultar("BDGSILTOPE")
+            Assert.AreEqual(0, DirectCast(DirectCast(form.Grid.DropDowns("DropDownTipoOperacionSilicie"), Janus.Windows.GridEX.GridEX).DataSource, DataTable).Rows.Count)
+        Finally
+            ShellSession.CloseForms()
+            lineas.Update(restaurar)
+        End Try
+    End Sub
+
     <Test()> Public Sub UnidadesDeMedidaSilicieGuardanSuUnidad()
         GuardaCodigo("BDGSILUDM", "tbMaestroUdMedida", "IDUdMedida", "S066L", "UdMedidaSilicie", "KGM")
     End Sub
