@@ -141,11 +141,12 @@ Public Class ImpuestosAlcohol
 
 			While hayMasRegistros OrElse clavePaginacion IsNot Nothing
 				Dim controlador As New ControladorServicio.ImpuestosAlcohol
-				Dim solicitudConsulta As Object = _
-				 controlador.ConvertirImpuestosAlcoholConsulta(datosConsultaSrv.DatosConsulta)
 				hayMasRegistros = False
 				If clavePaginacion IsNot Nothing Then _
 				 datosConsultaSrv.DatosConsulta.Cuerpo.ClavePaginacion = clavePaginacion
+				clavePaginacion = Nothing
+				Dim solicitudConsulta As Object = _
+				 controlador.ConvertirImpuestosAlcoholConsulta(datosConsultaSrv.DatosConsulta)
 
 				' Grabar en el fichero la petición generada.
 				Dim dataGrabarFichero As New GeneralSilicie.DataGrabarFichero(datosConsultaSrv.DatosConsulta, SilicieServicios.ImpuestosAlcohol, SilicieTipoOperacion.Consulta, False, "")
