@@ -140,13 +140,13 @@ Public Class ImpuestosAlmacenes
             Do While masTramos OrElse Not claveTramoAnterior Is Nothing
                 Dim aux As New ControladorServicio.ImpuestosAlmacenes
 
-                'Convertimos el asiento a formato servicio
-                Dim servicio = aux.ConvertirImpuestosAlmacenesConsulta(asientos.DatosConsulta)
-
                 masTramos = False
                 ' Only set from the second page on. The first request goes without a
                 ' pagination key.
                 If Not claveTramoAnterior Is Nothing Then asientos.DatosConsulta.Cuerpo.ClavePaginacion = claveTramoAnterior
+
+                'Convertimos el asiento a formato servicio
+                Dim servicio = aux.ConvertirImpuestosAlmacenesConsulta(asientos.DatosConsulta)
 
                 'Registramos el envio
                 Dim dataGrabar As New GeneralSilicie.DataGrabarFichero(asientos.DatosConsulta, SilicieServicios.ImpuestosAlmacenes, SilicieTipoOperacion.Consulta, False, String.Empty)
@@ -162,6 +162,7 @@ Public Class ImpuestosAlmacenes
                     ' rows gathered so far.
                     respuesta = aux.ImpuestosAlmacenesConsulta(asientos.UrlServicio, cert, servicio)
                 Catch ex As Exception
+                    claveTramoAnterior = Nothing
                     msgError = ex.Message
                     GeneralSilicie.RegistrarErrorEnLogProceso(logResultado, ex.Message)
                     GeneralSilicie.SaveExceptionInfo(ex)
