@@ -137,6 +137,7 @@ Public Class ImpuestosHidrocarburos
                    ' The key is written into the shared request, so each page's saved request
                    ' file carries its own page number.
                    result.DatosConsulta.Cuerpo.ClavePaginacion = cuerpoPaginacion
+                   cuerpoPaginacion = Nothing
                End If
 
                'Convertimos el objeto DataEnvio en el objeto DataSale del servicio WS
