@@ -150,13 +150,13 @@ Public Class ImpuestosTabaco
         ' continuation key exists.
         While firstTime OrElse Not claveContinuacion Is Nothing
             Dim oControladorImpuestosTabacoConsulta As New Cyrinex.Expertis.Application.ERP.BodegaSilicie.ControladorServicio.ImpuestosTabaco
-            Dim oServicio As Object = oControladorImpuestosTabacoConsulta.ConvertirImpuestosTabacoConsulta(oDatosEnvio.DatosConsulta)
             firstTime = False
 
             If Not claveContinuacion Is Nothing Then
                 '  Recuperar los siguientes registros
                 oDatosEnvio.DatosConsulta.Cuerpo.ClavePaginacion = claveContinuacion
             End If
+            Dim oServicio As Object = oControladorImpuestosTabacoConsulta.ConvertirImpuestosTabacoConsulta(oDatosEnvio.DatosConsulta)
 
             Dim oData As New GeneralSilicie.DataGrabarFichero(oDatosEnvio.DatosConsulta, SilicieServicios.ImpuestosTabaco, SilicieTipoOperacion.Consulta)
             Dim nombreFicheroEnvio As String = GeneralSilicie.GrabarFichero(oData)
@@ -167,6 +167,7 @@ Public Class ImpuestosTabaco
             Try
                 oRespuestaServicio = oControladorImpuestosTabacoConsulta.ImpuestosTabacoConsulta(oDatosEnvio.UrlServicio, oCertificate, oServicio)
             Catch ex As Exception
+                claveContinuacion = Nothing
                 sMensajeError = ex.Message
                 ' Grabamos el error del mensaje
                 GeneralSilicie.RegistrarErrorEnLogProceso(oLogProcess, ex.Message)
