@@ -17,8 +17,11 @@ Public Class SilicieSecurity
         Dim store As New X509Store(StoreName.My, StoreLocation.CurrentUser)
 
         store.Open(OpenFlags.ReadOnly)
-        GetCertificateX509_2 = GetCertificado(store)
-        store.Close()
+        Try
+            GetCertificateX509_2 = GetCertificado(store)
+        Finally
+            store.Close()
+        End Try
     End Function
 
     Private Function GetCertificado(ByVal store As X509Store) As Object
