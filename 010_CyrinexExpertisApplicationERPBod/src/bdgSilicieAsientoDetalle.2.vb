@@ -68,11 +68,13 @@ Partial Public Class BdgSilicieAsientoDetalle
         ' writes do not call the rules again. Both handlers are added back at the end.
         RemoveHandler mCurrentData.ColumnChanged, AddressOf CurrentDataColumnChanged
 
-        mCurrentRow.EndEdit()
-        CallBusinessRulesCab(e.Column.ColumnName)
-
-        AddHandler mCurrentData.ColumnChanging, AddressOf CurrentDataColumnChanging
-        AddHandler mCurrentData.ColumnChanged, AddressOf CurrentDataColumnChanged
+        Try
+            mCurrentRow.EndEdit()
+            CallBusinessRulesCab(e.Column.ColumnName)
+        Finally
+            AddHandler mCurrentData.ColumnChanging, AddressOf CurrentDataColumnChanging
+            AddHandler mCurrentData.ColumnChanged, AddressOf CurrentDataColumnChanged
+        End Try
     End Sub
 
     Protected Overridable Sub CallBusinessRulesCab(ByVal ColumnName As String)
@@ -236,7 +238,10 @@ Partial Public Class BdgSilicieAsientoDetalle
     Protected Overridable Function ValidarOperacion() As Boolean
         ' Duplicate references are checked only for new rows. Edited rows keep their number.
         If mCurrentRow.RowState = DataRowState.Added Then
-            Dim dtOperaciones As DataTable = New BdgSilicieAsiento().Filter(New FilterItem("NumRefInterno", mCurrentRow("NumRefInterno")))
+            Dim fOperaciones As New Filter
+            fOperaciones.Add(New FilterItem("NumRefInterno", mCurrentRow("NumRefInterno")))
+            fOperaciones.Add(New FilterItem("SYNOLOREs", mCurrentRow("SYNOLOREs")))
+            Dim dtOperaciones As DataTable = New BdgSilicieAsiento().Filter(fOperaciones)
             If Not dtOperaciones Is Nothing AndAlso dtOperaciones.Rows.Count > 0 Then
                 If ExpertisApp.GenerateMessage("El número de referencia esta usado. ¿Asignamos el siguiente libre automáticamente?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     mCurrentRow("NumRefInterno") = String.Empty
@@ -337,10 +342,10 @@ Partial Public Class BdgSilicieAsientoDetalle
     End Sub
 
     ''' <summary>
-    ''' The panel and Delete start enabled. Only a deleted row or a row already sent locks them.
+    ''' The panel starts enabled when a row is loaded, and Delete starts enabled. Only a deleted row or a row already sent locks them.
     ''' </summary>
     Protected Overridable Sub HabilitarControlesCabecera()
-        pnlMain.Enabled = True
+        pnlMain.Enabled = Not mCurrentRow Is Nothing
         HabilitarBotonToolbarDeleteOperacion(True)
 
         ' New rows always stay editable and deletable.

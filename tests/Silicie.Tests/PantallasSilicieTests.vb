@@ -212,6 +212,24 @@
         End Try
     End Sub
 
+    ''' <summary>A new entry of another establishment passes the duplicate reference check with that establishment's first reference, which the first establishment also uses.</summary>
+    <Test()> Public Sub UnAsientoNuevoDeOtroEstablecimientoNoDuplicaSuReferencia()
+        Dim detalle As New Cyrinex.Expertis.Application.ERP.BodegaSilicie.BdgSilicieAsientoDetalle
+        Dim host As New Form
+        Try
+            host.Controls.Add(detalle)
+            host.Show()
+            Pantallas.SinMensajes(Sub() detalle.GetAsientoNuevo("ES00002V2000B", "S066ALM"))
+            Dim referencia As String = CStr(detalle.CurrentRow("NumRefInterno"))
+            Assert.AreEqual(1, New BdgSilicieAsiento().Filter(New StringFilterItem("NumRefInterno", referencia)).Rows.Count, "The first establishment already uses " & referencia)
+            Dim valida As Boolean
+            Pantallas.SinMensajes(Sub() valida = CBool(detalle.GetType().GetMethod("ValidarOperacion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(detalle, Nothing)))
+            Assert.IsTrue(valida)
+        Finally
+            host.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>The query of entries at the agency opens with the company's NIF and the establishment's SYNOLOR chosen.</summary>
     <Test()> Public Sub ConsultaDeAsientosAbreConElEstablecimiento()
         Dim form As Form = Pantallas.Abrir("BDGSILCONSASI")
