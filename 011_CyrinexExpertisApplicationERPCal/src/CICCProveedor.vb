@@ -90,10 +90,11 @@ Public Class CICCProveedor
 
                             ' The grid cell is written only when the dialog returns OK.
                             If frmTexto.ShowDialog() = DialogResult.OK Then
-                                If Grid.GetValue("NCertificado") & String.Empty <> strTemp Then
+                                If Not String.Equals(frmTexto.Texto & String.Empty, strTemp, System.StringComparison.Ordinal) Then
                                     Grid.SetValue("NCertificado", frmTexto.Texto & String.Empty)
                                 End If
                             End If
+                            frmTexto.Dispose()
                     End Select
                 End If
         End Select
