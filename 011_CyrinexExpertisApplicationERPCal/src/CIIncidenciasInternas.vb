@@ -100,10 +100,12 @@ Public Class CIIncidenciasInternas
     End Sub
 
     Private Sub AdvSubfamilia_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles AdvSubFamilia.SetPredefinedFilter
-        ' The subfamily lookup is narrowed by both family and type, and only when the type box has
+        ' The subfamily lookup is narrowed by family and by type, each only when its box has
         ' text.
-        If [Global].Length(Me.AdvTipo.Text) > 0 Then
+        If [Global].Length(Me.AdvFamilia.Text) > 0 Then
             e.Filter.Add("IDFamilia", FilterOperator.Equal, Me.AdvFamilia.Value, FilterType.String)
+        End If
+        If [Global].Length(Me.AdvTipo.Text) > 0 Then
             e.Filter.Add("IDTipo", FilterOperator.Equal, Me.AdvTipo.Value, FilterType.String)
         End If
     End Sub

@@ -271,6 +271,19 @@
         End Try
     End Sub
 
+    ''' <summary>With a family chosen and no type, the subfamily box takes no subfamily of another family.</summary>
+    <Test()> Public Sub IncidenciasInternasNoTomanUnaSubfamiliaDeOtraFamilia()
+        Dim form As CIMnto = DirectCast(Abrir("CIINCINT"), CIMnto)
+        Try
+            Control(Of AdvSearch)(form, "AdvFamilia").Value = "A4F2"
+            Control(Of AdvSearch)(form, "AdvSubFamilia").Value = "A4S1"
+            Application.DoEvents()
+            Assert.AreEqual(String.Empty, Control(Of AdvSearch)(form, "AdvSubFamilia").Value & String.Empty, String.Join(" / ", Dialogos))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoProveedorAuditoriaMuestraElProveedor()
         Dim form As SimpleMnto = DirectCast(Abrir("MPROVAUDIT"), SimpleMnto)
         Try
