@@ -36,7 +36,7 @@ Public Class CIPPMClienteArticulo
                 dv = dtReclamacion.DefaultView
                 ' This is the claims table's DefaultView, so each pass replaces the previous
                 ' RowFilter on that shared view.
-                dv.RowFilter = "IDcliente= '" & dr("IDCliente") & "' and IDarticulo= '" & dr("IDArticulo") & "'"
+                dv.RowFilter = "IDcliente= '" & (dr("IDCliente") & String.Empty).Replace("'", "''") & "' and IDarticulo= '" & (dr("IDArticulo") & String.Empty).Replace("'", "''") & "'"
                 If dv.Count > 0 Then
                     ' Only the first matching claim row is used for each customer and item pair.
                     dr("CantidadReclamada") = dv.Item(0).Item("CantidadReclamada")
@@ -48,7 +48,7 @@ Public Class CIPPMClienteArticulo
                         dr("Diferencia") = dr("CantidadFacturada") - dv.Item(0).Item("CantidadReclamada")
                     End If
                     ' No invoiced quantity gives a rate of 0 instead of dividing by zero.
-                    If dr("CantidadFacturada") = 0 Then
+                    If IsDBNull(dr("CantidadFacturada")) OrElse dr("CantidadFacturada") = 0 Then
                         dr("PPM") = 0
                     Else
                         ' Defect rate in parts per million, returned times 1,000,000 over
