@@ -81,6 +81,15 @@ Partial Public Class CIRechazosProveedor
             End Select
         End If
 
+        If Nz(CmbRecepcionado.Value, enumBoolean.Indistinto) <> enumBoolean.Indistinto Then
+            Select Case CmbRecepcionado.Value
+                Case enumBoolean.Si
+                    e.Filter.Add(New IsNullFilterItem("FechaRealDocumentacion", False))
+                Case enumBoolean.No
+                    e.Filter.Add(New IsNullFilterItem("FechaRealDocumentacion", True))
+            End Select
+        End If
+
     End Sub
 
     ' Limpia los filtros seleccionados

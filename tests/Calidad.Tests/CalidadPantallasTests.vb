@@ -284,6 +284,24 @@
         End Try
     End Sub
 
+    ''' <summary>The seeded rejection, whose report is not received yet (no receipt date), is listed as not received and not as received.</summary>
+    <Test()> Public Sub RechazosProveedorFiltraPorRecepcionado()
+        Dim form As CIMnto = DirectCast(Abrir("CIRECHPROV"), CIMnto)
+        Try
+            Control(Of AdvSearch)(form, "AdvProblema").Value = "INC000900"
+            Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbRecepcionado").Value = enumBoolean.No
+            form.Execute()
+            Application.DoEvents()
+            CollectionAssert.AreEqual(New String() {"INC000900"}, Campo(form.Grid, "IDIncidencia"), String.Join(" / ", Dialogos))
+            Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbRecepcionado").Value = enumBoolean.Si
+            form.Execute()
+            Application.DoEvents()
+            CollectionAssert.IsEmpty(Campo(form.Grid, "IDIncidencia"), String.Join(" / ", Dialogos))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoProveedorAuditoriaMuestraElProveedor()
         Dim form As SimpleMnto = DirectCast(Abrir("MPROVAUDIT"), SimpleMnto)
         Try
