@@ -48,12 +48,15 @@ Public Class CIResumenDeEntregas
             Pet.Criterio = CmbCriterioCalif.Value
             Pet.Dt = ExpertisApp.ExecuteTask(Of CriterioValoracion.DataCriterio, DataTable) _
               (AddressOf CriterioValoracion.ResumenDeEntregas, Pet)
-            ' The grid is replaced only when the task returns rows. On an empty or null result,
-            ' the previous data stays on screen and no message is shown.
+            ' The grid is replaced with the task result. On an empty or null result,
+            ' the grid is cleared and a message is shown.
             If Not IsNothing(Pet.Dt) AndAlso Pet.Dt.Rows.Count > 0 Then
                 BindEditEvents(Pet.Dt)
                 Grid.DataSource = Pet.Dt
                 ExpertisApp.GenerateMessage("Proceso finalizado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                Grid.DataSource = Pet.Dt
+                ExpertisApp.GenerateMessage("No se han encontrado datos.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
             ExpertisApp.GenerateMessage("El Criterio Calificación es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
