@@ -47,7 +47,7 @@ Partial Public Class MntoIncidenciaInterna
             ' This check comes after the item is assigned above, so the item's NSerieObligatorio
             ' flag decides whether the delivery line's lote goes to the serial-number search or to
             ' the lot search.
-            If AdvArticulo.SelectedRow() IsNot Nothing AndAlso CBool(AdvArticulo.SelectedRow()("NSerieObligatorio")) Then
+            If AdvArticulo.SelectedRow() IsNot Nothing AndAlso CBool(Nz(AdvArticulo.SelectedRow()("NSerieObligatorio"), False)) Then
                 advNSerie.Value = e.Selected.Rows(0)("lote") & String.Empty
                 advNSerie.Text = e.Selected.Rows(0)("lote") & String.Empty
             Else
@@ -102,7 +102,7 @@ Partial Public Class MntoIncidenciaInterna
     Private Sub AdvLote_SelectionChanged(ByVal sender As System.Object, ByVal e As Engine.UI.AdvSearchSelectionChangedEventArgs)
         ' Location is taken from the lot row only when the item has a selected row and does not
         ' require serial numbers. A null flag counts as not required.
-        If AdvArticulo.SelectedRow() IsNot Nothing AndAlso Not Nz(AdvArticulo.SelectedRow()("NSerieObligatorio"), False) Then
+        If e.Selected IsNot Nothing AndAlso AdvArticulo.SelectedRow() IsNot Nothing AndAlso Not Nz(AdvArticulo.SelectedRow()("NSerieObligatorio"), False) Then
             Me.TxtUbicacion.Text = e.Selected.Rows(0)("Ubicacion") & String.Empty
         End If
     End Sub
