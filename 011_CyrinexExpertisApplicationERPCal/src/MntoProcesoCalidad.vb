@@ -166,9 +166,9 @@ Public Class MntoProcesoCalidad
         Else
             filRuta.Add(New NoRowsFilterItem)
         End If
-        ' The table holds only the rows for the operation current in grdAvance at navigation time.
+        ' The table holds the rows for every operation in grdAvance at navigation time.
         ' Later grid selections filter this table and do not query again.
-        dtControlProceso = New DataEngine().Filter("vCTLCIControlPautaProceso", New NumberFilterItem("IDOrdenRuta", grdAvance.GetValue("IDOrdenRuta")), Nothing, Nothing, False, False)
+        dtControlProceso = New DataEngine().Filter("vCTLCIControlPautaProceso", filRuta, Nothing, Nothing, False, False)
 
     End Sub
 

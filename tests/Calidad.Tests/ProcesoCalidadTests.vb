@@ -81,6 +81,19 @@
         CollectionAssert.Contains(Pantallas.Columna(Pantallas.Control(Of Grid)(form, "grdControlProceso"), "NumControl"), CStr(dt.Rows(0)("NumControl")))
     End Sub
 
+    ''' <summary>A control of a step other than the one current on opening the order (the packing step) is listed when that step is picked.</summary>
+    <Test()> Public Sub OtroPasoMuestraSusControles()
+        Dim bo As New OrdenRutaPauta
+        bo.Update(NuevaFila(bo, New Object() {"IDOrdenRuta", 110105, "TipoPauta", enumTipoPautaCalidad.ControlPautaProceso, "IDCaracteristica", "CALEST", "NumControl", 990, "FechaControl", New Date(2026, 3, 6), "Estado", 1}))
+        Try
+            Dim form As SimpleMnto = AbrirOrden()
+            Paso(form, "30")
+            CollectionAssert.Contains(Pantallas.Columna(Pantallas.Control(Of Grid)(form, "grdControlProceso"), "NumControl"), "990")
+        Finally
+            bo.Delete(bo.Filter(New NumberFilterItem("NumControl", 990)))
+        End Try
+    End Sub
+
     ''' <summary>A step whose operation has no process plan gets no control.</summary>
     <Test()> Public Sub UnPasoSinPautaDeProcesoNoGeneraControl()
         Dim form As SimpleMnto = AbrirOrden()
