@@ -182,7 +182,8 @@ Public Class PautaProceso
                     FilRuta.Add("IDRuta", FilterOperator.Equal, AdvRuta.Text)
                     Dim DtOp As DataTable = rt.Filter(FilRuta)
                     If Not DtOp Is Nothing AndAlso DtOp.Rows.Count > 0 Then
-                        UlblRuta.Text = DtOp.Rows(0)("DescOperacion")
+                        Dim DtRuta As DataTable = New Business.Negocio.ArticuloRuta().Filter(FilRuta)
+                        If Not DtRuta Is Nothing AndAlso DtRuta.Rows.Count > 0 Then UlblRuta.Text = DtRuta.Rows(0)("DescRuta") & String.Empty
                         Dim FilOperacion As New Engine.Filter
                         FilOperacion.Add("IDArticulo", FilterOperator.Equal, AdvArticulo.Value)
                         FilOperacion.Add("IDRutaOp", FilterOperator.Equal, AdvOperacion.Value)
