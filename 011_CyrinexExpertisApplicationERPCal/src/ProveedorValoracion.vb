@@ -67,6 +67,7 @@ Public Class ProveedorValoracion
                 Me.FrmColor.BackColor = Color.FromArgb(255, 255, 192)
                 ExpertisApp.GenerateMessage(Me.LblInfo.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
+            fechaIndicada.Dispose()
         End If
     End Sub
     ''' <summary>
