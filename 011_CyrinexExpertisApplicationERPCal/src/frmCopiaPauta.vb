@@ -215,6 +215,7 @@ Public Class frmCopiaPauta
         Dim objRuta As Ruta
         Dim dt As DataTable
 
+        Me.MIntIDRutaOp = 0
         If Length(AdvOperacion.Value & String.Empty) > 0 Then
             objFilter = New Filter
 
@@ -232,8 +233,8 @@ Public Class frmCopiaPauta
                 dt = objRuta.Filter(objFilter)
 
                 If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
-                    ' The field is set only when a row is found. On no match it keeps its previous
-                    ' value.
+                    ' The field is set only when a row is found. On no match it stays at
+                    ' zero.
                     Me.MIntIDRutaOp = CInt(dt.Rows(0)("IDRutaOp"))
                 End If
 
@@ -280,10 +281,14 @@ Public Class frmCopiaPauta
     End Sub
 
     Private Sub AdvRuta_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdvRuta.Validated
+        If Me.AdvRuta.EntityName = "TipoRuta" Then Me.AdvOperacion.Enabled = Length(Me.AdvRuta.Value) > 0
+        DatosOperacion()
         FiltrarCaracteristicas()
     End Sub
 
     Private Sub AdvRuta_SelectionChanged(ByVal sender As System.Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles AdvRuta.SelectionChanged
+        If Me.AdvRuta.EntityName = "TipoRuta" Then Me.AdvOperacion.Enabled = Length(Me.AdvRuta.Value) > 0
+        DatosOperacion()
         FiltrarCaracteristicas()
     End Sub
 
@@ -300,8 +305,8 @@ Public Class frmCopiaPauta
             If Me.MTipoPauta = enumTipoPautaCalidad.PautaInspeccion Then
                 ' Inspection plans copy between route operations, so the source route, destination
                 ' route and a destination operation above zero are all required. The source
-                ' operation is the last one DatosOperacion matched, or zero if none matched yet.
-                If Length(AdvRuta.Value) > 0 AndAlso Length(Me.MStrRutaDestino) > 0 AndAlso Me.MIntIDRutaOpDestino > 0 Then
+                ' operation is the one DatosOperacion matched for the current route and must be above zero.
+                If Length(AdvRuta.Value) > 0 AndAlso Length(Me.MStrRutaDestino) > 0 AndAlso Me.MIntIDRutaOpDestino > 0 AndAlso Me.MIntIDRutaOp > 0 Then
                     ' The grid is filled only by FiltrarCaracteristicas, so a copy goes ahead only
                     ' after the current source selection has listed at least one plan line.
                     If Me.GridPauta.RecordCount > 0 Then
