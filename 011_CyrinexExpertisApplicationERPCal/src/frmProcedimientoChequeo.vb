@@ -128,7 +128,7 @@ Public Class frmProcedimientoChequeo
     Private Sub GridChequeo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridChequeo.Click
         With Me.GridChequeo
             Dim area As GridArea = .HitTest
-            If area = GridArea.Caption Or area = GridArea.ColumnHeader Then
+            If area = GridArea.Cell Then
                 Dim column As GridEXColumn = .ColumnFromPoint
                 If Not IsNothing(column) Then
                     Dim strColumnKey As String = column.Key
@@ -136,7 +136,7 @@ Public Class frmProcedimientoChequeo
                     If strColumnKey = "IconoDiferencias" Then
                         Dim formulario As New Cyrinex.Expertis.Application.ERP.CommonClasses.FormularioTexto
                         formulario.SoloLectura = False
-                        ' The value is read from the current row, not the clicked header.
+                        ' The value is read from the current row, which is the clicked one.
                         ' Concatenating String.Empty turns a null value into an empty string.
                         formulario.Texto = .GetValue("Diferencias") & String.Empty
 
