@@ -103,7 +103,7 @@ Public Class frmRutaPlanControl
                             newRow.ID = Rows(0)("IDRuta") & String.Empty
                             newRow.Desc = Rows(0)("DescRuta") & String.Empty
                         Else
-                            Rows = Dt.Rows(0)("IDArticulo='" & StrArticulo & "'")
+                            Rows = Dt.Select("IDArticulo='" & StrArticulo & "'")
 
                             If Rows.Length > 0 Then
                                 newRow.ID = Rows(0)("IDRuta") & String.Empty
@@ -141,10 +141,9 @@ Public Class frmRutaPlanControl
                 DtCopy = MDtRuta.Copy
                 Dim Rows() As DataRow = DtCopy.Select("IDArticulo='" & StrArticulo & "'")
                 For Each Row As DataRow In Rows
-                    ' Values are added by position, so the source columns must begin with
-                    ' IDRuta, DescRuta, TipoRuta and Principal in that order. An ItemArray
-                    ' with more than four values throws.
-                    DtResult.Rows.Add(Row.ItemArray)
+                    ' Values are copied by column name, so any other columns of the source
+                    ' are left out.
+                    DtResult.Rows.Add(Row("IDRuta"), Row("DescRuta"), Row("TipoRuta"), Row("Principal"))
                 Next
                 Return DtResult
 
@@ -156,7 +155,7 @@ Public Class frmRutaPlanControl
         Dim StrArticulos As String
 
         If Not MDtData Is Nothing AndAlso MDtData.Rows.Count > 0 Then
-            Dim Dt As DataTable = MDtData.Clone
+            Dim Dt As DataTable = MDtData.Copy
             Dim Rows() As DataRow = Dt.Select
 
             For Each Row As DataRow In Rows
