@@ -95,7 +95,7 @@ Partial Public Class CFControl
             Return mVerSecuencia
         End Get
         Set(ByVal Value)
-            mVerSecuencia = False
+            mVerSecuencia = CBool(Value)
         End Set
     End Property
 
@@ -374,6 +374,8 @@ Partial Public Class CFControl
             ' both follow the scroll position.
             TopPanel.Refresh()
             LeftPanel.Refresh()
+            brushLapse.Dispose()
+            penLine.Dispose()
 
         ElseIf sender Is TopPanel Then
             Dim pntLine As New Pen(mStringColor, 3)
@@ -406,13 +408,12 @@ Partial Public Class CFControl
                             If wdt = DetailPanel.Width Then wdt = x
                         End If
                     Else
-                        ' In year view, a label that starts with the first two or first one
-                        ' upper-case letters of the culture's first month name marks the start of
-                        ' a year.
-                        If textSmall(0).StartsWith(System.Globalization.CultureInfo.CurrentCulture. _
-                            DateTimeFormat.MonthNames(0).Substring(0, 2).ToUpper) Or _
-                            textSmall(0).StartsWith(System.Globalization.CultureInfo.CurrentCulture. _
-                            DateTimeFormat.MonthNames(0).Substring(0, 1).ToUpper) Then
+                        ' In year view, a label that is the culture's first month name, full or
+                        ' abbreviated as SelectCalText writes it, marks the start of a year.
+                        If textSmall(0) = System.Globalization.CultureInfo.CurrentCulture. _
+                            DateTimeFormat.GetMonthName(1).ToUpper Or _
+                            textSmall(0) = System.Globalization.CultureInfo.CurrentCulture. _
+                            DateTimeFormat.GetAbbreviatedMonthName(1).ToUpper Then
                             ' Only the first year boundary found is kept, so the left-edge title
                             ' can show the year before it.
                             If Not blnFound Then
@@ -446,6 +447,8 @@ Partial Public Class CFControl
                     e.Graphics.DrawString(Str, Me.Font, brushString, 0, hgt - TitleTextPosition)
                 End If
             End If
+            pntLine.Dispose()
+            penLine2.Dispose()
 
         ElseIf sender Is LeftPanel Then
             Dim penLine1 As New Pen(mRowBorderColor, 1)
@@ -478,14 +481,17 @@ Partial Public Class CFControl
                         Dim newRect As New Rectangle(rct.X + 1, rct.Y + 1, rct.Width - 1, rct.Height - 1)
                         Dim br As New Drawing2D.LinearGradientBrush(newRect, clr, Color.White, Drawing2D.LinearGradientMode.BackwardDiagonal)
                         e.Graphics.FillRectangle(br, newRect)
+                        br.Dispose()
                     End If
                     e.Graphics.DrawString(objRow.Text, mFont, brushString, New RectangleF(rct.X, rct.Y, rct.Width, rct.Height))
                     IdxVisible += 1
                 End If
             Next i
+            penLine1.Dispose()
         ElseIf sender Is IconPanel Then
             If IconPanel.Visible Then
                 Dim penLine2 As New Pen(mRowBorderColor, 1)
+                Dim sfIcon As New StringFormat
                 Dim IdxVisible As Integer = GetVisibleRowIndexFromY(e.ClipRectangle.Y)
                 Dim Idx As Integer = GetRowIndexFromY(e.ClipRectangle.Y)
                 For i As Integer = Idx To idxEnd
@@ -499,15 +505,18 @@ Partial Public Class CFControl
                             If iSize > rct.Width Then iSize = rct.Width
                             e.Graphics.DrawIcon(objRow.Icon, New Rectangle(rct.X + 4, rct.Y, iSize, iSize))
                         End If
-                        e.Graphics.DrawString(objRow.IconText, mFont, brushString, New RectangleF(rct.X, rct.Y + (rct.Height / 2), rct.Width, rct.Height / 2), New StringFormat)
+                        e.Graphics.DrawString(objRow.IconText, mFont, brushString, New RectangleF(rct.X, rct.Y + (rct.Height / 2), rct.Width, rct.Height / 2), sfIcon)
                         IdxVisible += 1
                     End If
                 Next i
+                penLine2.Dispose()
+                sfIcon.Dispose()
             End If
         End If
 
         ' The scroll extent is recomputed after every paint, so changes in row visibility or scale
         ' also change the scrollable area.
+        brushString.Dispose()
         DetailPanel.AutoScrollMinSize = New System.Drawing.Size(TransformTotalMinutesPixels(), VisibleRowsCount() * RowHeight)
     End Sub
 
