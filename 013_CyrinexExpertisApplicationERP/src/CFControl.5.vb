@@ -41,10 +41,14 @@ Partial Public Class CFControl
                     objLinePen.DashStyle = Drawing2D.DashStyle.Dash
                     objLineGraphics = TopPanel.CreateGraphics
                     objLineGraphics.DrawLine(objLinePen, e.X, 0, e.X, Me.Height)
+                    objLineGraphics.Dispose()
                     objLineGraphics = Splitter2.CreateGraphics
                     objLineGraphics.DrawLine(objLinePen, e.X, 0, e.X, Me.Height)
+                    objLineGraphics.Dispose()
                     objLineGraphics = DetailPanel.CreateGraphics
                     objLineGraphics.DrawLine(objLinePen, e.X, 0, e.X, Me.Height)
+                    objLineGraphics.Dispose()
+                    objLinePen.Dispose()
                 End If
             End If
 
@@ -271,14 +275,19 @@ Partial Public Class CFControl
         objLinePen.Width = 2
         objLineGraphics = LeftPanel.CreateGraphics
         objLineGraphics.DrawLine(objLinePen, 0, PosY, Me.Width, PosY)
+        objLineGraphics.Dispose()
         objLineGraphics = Splitter1.CreateGraphics
         objLineGraphics.DrawLine(objLinePen, 0, PosY, Me.Width, PosY)
+        objLineGraphics.Dispose()
         objLineGraphics = DetailPanel.CreateGraphics
         ' DetailPanel and IconPanel start below the shadow strip, so the line is drawn that much
         ' higher there to stay level with LeftPanel.
         objLineGraphics.DrawLine(objLinePen, 0, PosY - LeftShadowPanel.Height, Me.Width, PosY - LeftShadowPanel.Height)
+        objLineGraphics.Dispose()
         objLineGraphics = IconPanel.CreateGraphics
         objLineGraphics.DrawLine(objLinePen, 0, PosY - LeftShadowPanel.Height, Me.Width, PosY - LeftShadowPanel.Height)
+        objLineGraphics.Dispose()
+        objLinePen.Dispose()
     End Sub
 
     Private Sub LeftPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LeftPanel.MouseDown
@@ -404,6 +413,7 @@ Partial Public Class CFControl
             Else
                 mnuMenuRow.Commands(3).Text = "Ver Información"
             End If
+            RaiseEvent MenuRowPopup(Rows(mRowIndex), mnuMenuRow, New System.EventArgs)
             mnuMenuRow.Show(Me)
             mnuMenuRow.Close()
         End If
@@ -456,6 +466,8 @@ Partial Public Class CFControl
             objLineGraphics = DetailPanel.CreateGraphics
             objLineGraphics.DrawLine(objLinePen, 0, PointToClient(New Point(e.X, e.Y)).Y - TopPanel.Height - Splitter2.Height, Me.Width, PointToClient(New Point(e.X, e.Y)).Y - TopPanel.Height - Splitter2.Height)
             objLineGraphics.DrawLine(objLinePen, PointToClient(New Point(e.X, e.Y)).X - LeftPanel.Width - Splitter1.Width, 0, PointToClient(New Point(e.X, e.Y)).X - LeftPanel.Width - Splitter1.Width, Me.Height)
+            objLineGraphics.Dispose()
+            objLinePen.Dispose()
         End If
 
     End Sub
@@ -503,21 +515,6 @@ Partial Public Class CFControl
         If mState = State.Zoom And mblnOverDetailPanel Then
             If (e.X >= 0 And e.X <= DetailPanel.Width) And (e.Y >= 0 And e.Y <= DetailPanel.Height) Then
                 'redibujar
-                If ZoomHistory Is Nothing OrElse ZoomHistory.Length <= 0 Then
-                    ReDim Preserve ZoomHistory(0)
-                Else
-                    ReDim Preserve ZoomHistory(ZoomHistory.Length)
-                End If
-
-                mUZRelation = mRelation
-                ZoomHistory(ZoomHistory.Length - 1).UZRelation = mRelation
-                mUZRowHeight = RowHeight
-                ZoomHistory(ZoomHistory.Length - 1).RowHeight = mUZRowHeight
-                mUZDetail = DetailPanel.AutoScrollPosition
-                ZoomHistory(ZoomHistory.Length - 1).UZDetail = mUZDetail
-                mUZUnitLength = mUnitLength
-                ZoomHistory(ZoomHistory.Length - 1).UZUnitLength = mUZUnitLength
-
                 Dim rectRectangle As Rectangle
                 rectRectangle = GetDrawingRectangle(e.X, e.Y)
                 Dim intIndex, intIndex2, intIndex3, intPercent As Integer
@@ -526,6 +523,21 @@ Partial Public Class CFControl
                 intIndex3 = CType(GetVisibleRowIndexFromY(rectRectangle.Y + rectRectangle.Height), Integer)
                 If intIndex2 < Rows.Length - 1 And Not rectRectangle.Equals(Rectangle.Empty) Then
                     If rectRectangle.Height > 0 And rectRectangle.Width > 0 Then
+                        If ZoomHistory Is Nothing OrElse ZoomHistory.Length <= 0 Then
+                            ReDim Preserve ZoomHistory(0)
+                        Else
+                            ReDim Preserve ZoomHistory(ZoomHistory.Length)
+                        End If
+
+                        mUZRelation = mRelation
+                        ZoomHistory(ZoomHistory.Length - 1).UZRelation = mRelation
+                        mUZRowHeight = RowHeight
+                        ZoomHistory(ZoomHistory.Length - 1).RowHeight = mUZRowHeight
+                        mUZDetail = DetailPanel.AutoScrollPosition
+                        ZoomHistory(ZoomHistory.Length - 1).UZDetail = mUZDetail
+                        mUZUnitLength = mUnitLength
+                        ZoomHistory(ZoomHistory.Length - 1).UZUnitLength = mUZUnitLength
+
                         Dim rectR1, rectR2 As Rectangle
                         Dim decReal, decCatchy, decLast As Double
                         rectR1 = GetRowHeaderRect(intIndex2)
@@ -538,8 +550,9 @@ Partial Public Class CFControl
                         decReal = CType(DetailPanel.Height / 100 * intPercent, Double)
                         ' The percent cancels out, so decLast is panel height over selection
                         ' height. A 100 px tall selection in a 400 px panel makes rows four times
-                        ' taller. When intPercent is 0 both products are 0 and the ratio is NaN.
-                        decLast = decReal / decCatchy
+                        ' taller. It is taken from the two heights directly, so it stays defined
+                        ' when intPercent is 0.
+                        decLast = CType(DetailPanel.Height, Double) / CType(rectRectangle.Height, Double)
                         ' Row height must be set before GetVisibleRowYFromIndex gives the new
                         ' scroll position, since row offsets depend on it.
                         EstablishRowHeight(RowHeight * decLast)
@@ -604,6 +617,7 @@ Partial Public Class CFControl
         Dim frmRows As New frmRowsSelection
         frmRows.Rows = Rows
         frmRows.ShowDialog(Me)
+        frmRows.Dispose()
     End Sub
 
 #End Region

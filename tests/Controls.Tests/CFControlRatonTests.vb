@@ -97,4 +97,21 @@
         Assert.Greater(detail.AutoScrollMinSize.Width, anchoSemana)
     End Sub
 
+    <Test()> Public Sub UnClicSinArrastrarEnModoZoomNoSeDeshaceComoUnZoom()
+        Dim anchoSemana As Integer = detail.AutoScrollMinSize.Width
+        DirectCast(cf.GetType().GetProperty("mnuZoom", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(cf, Nothing), Janus.Windows.UI.CommandBars.UICommand).PerformClick()
+        Application.DoEvents()
+        Raton("OnMouseDown", MouseButtons.Left, 100, 10)
+        Raton("OnMouseMove", MouseButtons.Left, 400, 2 * cf.RowHeight - 10)
+        Raton("OnMouseUp", MouseButtons.Left, 400, 2 * cf.RowHeight - 10)
+        Assert.Greater(detail.AutoScrollMinSize.Width, anchoSemana)
+
+        ' A click that drags no rectangle zooms nothing, so undoing goes back to the week.
+        Raton("OnMouseDown", MouseButtons.Left, 200, 10)
+        Raton("OnMouseUp", MouseButtons.Left, 200, 10)
+        cf.UndoZoom()
+        Application.DoEvents()
+        Assert.AreEqual(anchoSemana, detail.AutoScrollMinSize.Width)
+    End Sub
+
 End Class

@@ -179,6 +179,25 @@
         Assert.IsEmpty(errores)
     End Sub
 
+    <Test()> Public Sub ElBotonDerechoEnLaInformacionDeUnaFilaAbreElMenuDeEsaFila()
+        Dim filas As New List(Of Row)
+        AddHandler cf.MenuRowPopup, Sub(fila As Row, menu As Janus.Windows.UI.CommandBars.UIContextMenu, e As EventArgs) filas.Add(fila)
+        Dim cabeceras As Control = cf.Controls.Find("LeftPanel", True)(0)
+        Dim sombra As Control = cf.Controls.Find("LeftShadowPanel", True)(0)
+        Dim iconos As Control = cf.Controls.Find("IconPanel", True)(0)
+        cf.ViewIcons = True
+        Application.DoEvents()
+
+        ' First the first row's header, then the third row's information.
+        Pulsar(cabeceras, MouseButtons.Right, 20, sombra.Height + cf.RowHeight \ 2)
+        Application.DoEvents()
+        Pulsar(iconos, MouseButtons.Right, 5, 2 * cf.RowHeight + cf.RowHeight \ 2)
+        Application.DoEvents()
+
+        Assert.AreEqual(New Row() {cf.Rows(0), cf.Rows(2)}, filas.ToArray())
+        Assert.IsEmpty(errores)
+    End Sub
+
     <Test()> Public Sub LaEscalaHorariaEnsanchaLasHoras()
         Dim anchoDia As Integer = detail.AutoScrollMinSize.Width
         ' The scale entries of the control's menu are those of its command manager.
