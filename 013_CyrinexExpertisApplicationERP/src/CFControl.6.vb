@@ -116,8 +116,11 @@ Partial Public Class CFControl
 
                     e.Graphics.FillRectangle(MyHatchBrush, rectBorder.X + (objItem.ItemStyle.Border.Width - insetBorder), rectBorder.Y + (objItem.ItemStyle.Border.Width - insetBorder), rectBorder.Width - (2 * (objItem.ItemStyle.Border.Width - insetBorder)) + 1, rectBorder.Height - (2 * (objItem.ItemStyle.Border.Width - insetBorder)) + 1)
                 End If
+                MyHatchBrush.Dispose()
             End If
         End If
+        If Not myBrush Is Nothing Then myBrush.Dispose()
+        If Not myPen Is Nothing Then myPen.Dispose()
 
         ' DateTime.MinValue marks "no shadow". Otherwise a checkerboard is painted from the item
         ' start to ShadowEndDate, over the fill already drawn.
@@ -128,6 +131,7 @@ Partial Public Class CFControl
             objShadowRect = GetRectangle(rowIndex, objItem, objItem.ShadowEndDate, ItemIndex)
             ShadowBrush = New HatchBrush(HatchStyle.SmallCheckerBoard, Color.Gray, objItem.Color)
             e.Graphics.FillRectangle(ShadowBrush, objShadowRect)
+            ShadowBrush.Dispose()
         End If
 
         'Dibuja el texto
@@ -330,6 +334,7 @@ Partial Public Class CFControl
         grf = IconPanel.CreateGraphics
         ' The panel only ever widens, to the padded icon text plus 10 pixels or to the icon width.
         sizeString = grf.MeasureString("  " & oRow.IconText & "  ", Me.Font)
+        grf.Dispose()
         If sizeString.Width > IconPanel.Width Then
             IconPanel.Width = sizeString.Width + 10
         End If
@@ -370,6 +375,7 @@ Partial Public Class CFControl
         mLastTypeDate = ZoomHistory(ZoomHistory.Length - 1).DateType
         mNewRelation = ZoomHistory(ZoomHistory.Length - 1).UZRelation
         mMaxUnitLength = ZoomHistory(ZoomHistory.Length - 1).UZUnitLength
+        mUZDetail = ZoomHistory(ZoomHistory.Length - 1).UZDetail
         ' Removing the only entry sets ZoomHistory to Nothing, which then disables undo.
         If ZoomHistory.Length - 2 < 0 Then
             ZoomHistory = Nothing
