@@ -371,7 +371,7 @@ Partial Public Class CFControl
     ' Para que se calcule un nuevo Relation con el rango superior.
 
     Private Sub CheckCalText(ByVal UnitLength As Integer)
-        Dim g As Graphics = Me.DetailPanel.CreateGraphics
+        Using g As Graphics = Me.DetailPanel.CreateGraphics
 
         ' Day
         If mTypeDate = TypeDate.Dia Then
@@ -477,6 +477,7 @@ Partial Public Class CFControl
                 End If
             End If
         End If
+        End Using
     End Sub
 
 #End Region
@@ -508,8 +509,8 @@ Partial Public Class CFControl
 
                     If s.Width < mUnitLength Then
                         strText(0) = Me.TransformPixelsDay(i).ToString("t")
-                        ' Keeps only the hour part of the short time, the text before the ":".
-                        strText(0) = Me.TransformPixelsDay(i).ToString("t").Substring(0, strText(0).IndexOf(":"))
+                        ' Keeps only the hour part of the short time, the text before the time separator.
+                        strText(0) = Me.TransformPixelsDay(i).ToString("t").Substring(0, strText(0).IndexOf(dfi.DateTimeFormat.TimeSeparator))
                         strText(1) = Me.TransformPixelsDay(i).ToString("D").ToUpper
                     End If
                 End If
@@ -809,6 +810,7 @@ Partial Public Class CFControl
                 grph.DrawLine(Pen3, StartPoint.X + (EndPoint.X - StartPoint.X) \ 2, EndPoint.Y, EndPoint.X, EndPoint.Y)
             End If
         End If
+        Pen3.Dispose()
     End Sub
 #End Region
 
