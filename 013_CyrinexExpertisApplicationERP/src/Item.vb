@@ -101,7 +101,9 @@ Public Class Item
         Me.StartDate = NewStartDate
         Me.EndDate = NewEndDate
 
-        Me.ShadowEndDate.Add(ts)
+        If Me.ShadowEndDate <> Date.MinValue Then
+            Me.ShadowEndDate = Me.StartDate.Add(ts)
+        End If
 
     End Sub
 

@@ -198,6 +198,18 @@
         Assert.IsEmpty(errores)
     End Sub
 
+    <Test()> Public Sub UnItemMovidoDeHoraLlevaSuPreparacionConEl()
+        Dim tarea As Item = cf.AddItem(Inicio.AddHours(8), Inicio.AddHours(10), 0, Color.Orange)
+        ' Half an hour of preparation at its start.
+        tarea.ShadowEndDate = Inicio.AddHours(8).AddMinutes(30)
+
+        cf.Rows(0).MovingItem(Inicio.AddHours(13), tarea)
+
+        Assert.AreEqual(Inicio.AddHours(13), tarea.StartDate)
+        Assert.AreEqual(Inicio.AddHours(15), tarea.EndDate)
+        Assert.AreEqual(Inicio.AddHours(13).AddMinutes(30), tarea.ShadowEndDate)
+    End Sub
+
     <Test()> Public Sub LaEscalaHorariaEnsanchaLasHoras()
         Dim anchoDia As Integer = detail.AutoScrollMinSize.Width
         ' The scale entries of the control's menu are those of its command manager.
