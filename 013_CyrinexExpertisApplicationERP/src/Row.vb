@@ -291,7 +291,7 @@ Public Class Row
         For Each objItem As Item In objItems
 
             'Para todas las condiciones de esa fila
-            If Not (objItem.EndDate < dtStartDate) Then
+            If Not (objItem.EndDate < dtStartDate) AndAlso Not (objItem.StartDate > dtEndDate) Then
 
 
                 'si la condicion termina despues - 2 - 

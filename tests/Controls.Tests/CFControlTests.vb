@@ -210,6 +210,14 @@
         Assert.AreEqual(Inicio.AddHours(13).AddMinutes(30), tarea.ShadowEndDate)
     End Sub
 
+    <Test()> Public Sub LasHorasOcupadasSonLasDeLosItemsQueCaenEnElPeriodo()
+        cf.AddLapse(Inicio.AddHours(8), Inicio.AddHours(18), 0)
+        cf.AddItem(Inicio.AddHours(9), Inicio.AddHours(10), 0, Color.Orange)
+        ' A task from 12:00 to 14:00 lies after the period asked for and adds nothing to it.
+        cf.AddItem(Inicio.AddHours(12), Inicio.AddHours(14), 0, Color.Blue)
+        Assert.AreEqual(1.0, cf.Rows(0).GetOccupationHours(Inicio.AddHours(8), Inicio.AddHours(11)), 0.0001)
+    End Sub
+
     <Test()> Public Sub LaEscalaHorariaEnsanchaLasHoras()
         Dim anchoDia As Integer = detail.AutoScrollMinSize.Width
         ' The scale entries of the control's menu are those of its command manager.
