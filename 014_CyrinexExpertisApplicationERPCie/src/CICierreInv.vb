@@ -443,7 +443,11 @@ Public Class CICierreInv
                         ActiveExecuteActions()
                         Me.Cursor = Cursors.Default
 
-                        ExpertisApp.GenerateMessage("Proceso finalizado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        If blnOK Then
+                            ExpertisApp.GenerateMessage("Proceso finalizado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Else
+                            ExpertisApp.GenerateMessage("Error en el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        End If
                         Me.Execute()
                     End If
                 End If
@@ -488,6 +492,12 @@ Public Class CICierreInv
                 ' LimpiarFiltros restores the default fiscal year but keeps the period, so the
                 ' reload below queries that year with the same period.
                 LimpiarFiltros()
+                mblnPropuestaCorrecta = False
+                mblnCierreCerrado = False
+                mblnCierreContabilizado = False
+                Dim odtEjerc As DataTable = New EjercicioContable().SelOnPrimaryKey(mstrEjercicioactual)
+                mblnEjercicioCerrado = False
+                If Not odtEjerc Is Nothing AndAlso odtEjerc.Rows.Count > 0 Then mblnEjercicioCerrado = odtEjerc.Rows(0)("EjercicioCerrado")
                 ULblPropuestaCorrecta.Text = "NO"
                 ULblCerrado.Text = "NO"
                 ULblContabilizado.Text = "NO"
@@ -637,9 +647,9 @@ Public Class CICierreInv
         Else
 
             Dim objForm As New frmDetalleMvto
-            ' The grid's current row position is used as an index into the bound DataTable, so
-            ' this relies on the grid listing rows in the table's order.
-            Dim odrGrid As DataRow = CType(Grid.DataSource, DataTable).Rows(Grid.GetRow.RowIndex)
+            ' The data row bound to the grid's current row is passed, whatever the grid's
+            ' sort or grouping.
+            Dim odrGrid As DataRow = CType(Grid.GetRow.DataRow, DataRowView).Row
             objForm.AbrirDetalle(odrGrid, Origen)
 
         End If
@@ -819,9 +829,9 @@ Public Class CICierreInv
             End If
 
             'Ver si el artivulo está activo
-            If Not e.Row.Cells.Item("Activo").Value Then
+            If IsDBNull(e.Row.Cells.Item("Activo").Value) Then
                 e.Row.Cells.Item("PrecioAlmacenA").FormatStyle = Grid.FormatStyles.Item("ArticuloNoActivo")
-            ElseIf IsDBNull(Grid.GetValue("Activo")) Then
+            ElseIf Not e.Row.Cells.Item("Activo").Value Then
                 e.Row.Cells.Item("PrecioAlmacenA").FormatStyle = Grid.FormatStyles.Item("ArticuloNoActivo")
             End If
         End If

@@ -191,6 +191,32 @@
         End Try
     End Sub
 
+    <Test()> Public Sub ElDetalleDeUnaLineaDeLaListaOrdenadaEsElDeSuArticulo()
+        Dim form As CIMnto = AbrirCierre("2026", 3, New Date(2026, 3, 31))
+        Ayudas.Accion(form, "Propuesta de Cierre", Function(t As String) DialogResult.OK)
+        Try
+            ' The user sorts the list by article, last first, and opens the detail of its first line.
+            form.Grid.RootTable.SortKeys.Clear()
+            form.Grid.RootTable.SortKeys.Add(New Janus.Windows.GridEX.GridEXSortKey(form.Grid.RootTable.Columns("IDArticulo"), Janus.Windows.GridEX.SortOrder.Descending))
+            Application.DoEvents()
+            Dim articulos As List(Of String) = Ayudas.Columna(form.Grid, "IDArticulo")
+            Assert.AreNotEqual(articulos(0), CStr(CType(form.Grid.DataSource, DataTable).Rows(0)("IDArticulo")))
+            form.Grid.Row = 0
+            Dim accion As Cyrinex.Expertis.Engine.UI.Action = form.Grid.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Mostrar Detalle Stock a Fecha")
+            Dim articulo As String = Nothing
+            Dim textos As List(Of String) = Ayudas.Responder(Sub() accion.ActionSub.Invoke(), Function(t As String) DialogResult.OK,
+                                                             Sub(f As Form)
+                                                                 articulo = Ayudas.Control(Of System.Windows.Forms.Control)(f, "txtIDArticulo").Text
+                                                                 f.DialogResult = DialogResult.Cancel
+                                                                 f.Close()
+                                                             End Sub)
+            Assert.AreEqual(articulos(0), articulo, String.Join(" | ", textos))
+        Finally
+            Ayudas.Accion(form, "Eliminar Propuesta de Cierre", Function(t As String) If(t.Contains("Desea continuar"), DialogResult.Yes, DialogResult.OK))
+        End Try
+        Assert.IsNull(Cierre("2026", 3))
+    End Sub
+
     <Test()> Public Sub ElDetalleDeStockAFechaMuestraLosMovimientosDelPeriodo()
         Dim form As CIMnto = AbrirCierre("2026", 10, New Date(2026, 10, 31))
         form.Grid.Row = Ayudas.Fila(form.Grid, "IDArticulo", "A4-MESA")
