@@ -528,7 +528,11 @@ Public Class CICierreInventario : Inherits Cyrinex.Expertis.Engine.UI.CIMnto
             ActiveExecuteActions()
 
             Cursor = Cursors.Default
-            ExpertisApp.GenerateMessage("Proceso finalizado.")
+            If bResultado Then
+                ExpertisApp.GenerateMessage("Proceso finalizado.")
+            Else
+                ExpertisApp.GenerateMessage("Error en el proceso.")
+            End If
             Me.Execute()
         End If
 
@@ -717,8 +721,8 @@ Public Class CICierreInventario : Inherits Cyrinex.Expertis.Engine.UI.CIMnto
         Dim rw As DataRow
         Dim frmDetalle As New frmDetalleMvto
 
-        ' The current grid row is located in the bound DataTable by its RowIndex.
-        rw = CType(Grid.DataSource, DataTable).Rows(Me.Grid.GetRow.RowIndex)
+        ' The current grid row is taken from the data row bound to it.
+        rw = CType(Me.Grid.GetRow.DataRow, DataRowView).Row
 
         If frmDetalle.AbrirDetalle(rw, Origen) = Windows.Forms.DialogResult.OK Then
             Execute()
@@ -899,9 +903,9 @@ Public Class CICierreInventario : Inherits Cyrinex.Expertis.Engine.UI.CIMnto
                 e.Row.Cells("PrecioUltimoA").FormatStyle = Me.Grid.FormatStyles.Item("PrecioAlmacen")
             End If
 
-            If Not e.Row.Cells("Activo").Value Then
+            If IsDBNull(e.Row.Cells("Activo").Value) Then 'Si Activo es nulo, lo pintamos como no activo
                 e.Row.Cells("PrecioAlmacenA").FormatStyle = Me.Grid.FormatStyles.Item("ArticuloNoActivo")
-            ElseIf IsDBNull(Me.Grid.GetValue("Activo")) Then 'Si Activo es nulo, lo pintamos como no activo
+            ElseIf Not e.Row.Cells("Activo").Value Then
                 e.Row.Cells("PrecioAlmacenA").FormatStyle = Me.Grid.FormatStyles.Item("ArticuloNoActivo")
             End If
 
