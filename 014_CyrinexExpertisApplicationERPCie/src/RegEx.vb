@@ -626,10 +626,10 @@ Public Class RegEx
                     End If
                     mdtCierre.DefaultView.RowFilter = sFilter.Compose(New AdoFilterComposer)
                     Me.cmbUltimoCierre.Filter = sFilter
-                    If Not IsNothing(Me.cmbUltimoCierre.DataSource) AndAlso CType(Me.cmbUltimoCierre.DataSource, DataTable).Rows.Count > 0 Then
-                        ' Reads row 0 from the table itself, not from its filtered view, so it is
-                        ' the first row of the sort order above.
-                        Me.cmbUltimoCierre.Value = mdtCierre.Rows(0).Item("IDMesCierre")
+                    If Not IsNothing(Me.cmbUltimoCierre.DataSource) AndAlso CType(Me.cmbUltimoCierre.DataSource, DataTable).Rows.Count > 0 AndAlso mdtCierre.DefaultView.Count > 0 Then
+                        ' Reads row 0 from the filtered view, so it is the first row of the sort
+                        ' order above that passes the filter.
+                        Me.cmbUltimoCierre.Value = mdtCierre.DefaultView(0).Item("IDMesCierre")
                     End If
                 End If
             End If
