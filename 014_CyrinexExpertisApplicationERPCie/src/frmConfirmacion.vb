@@ -257,10 +257,11 @@ Partial Public Class frmConfirmacion
         If Not e.Selected Is Nothing AndAlso e.Selected.Rows.Count > 0 AndAlso _
             [Global].Length(AdvEjercicio.Text) > 0 AndAlso [Global].Length(AdvPeriodo.Text) > 0 Then
 
-            ' A period without FechaHasta is rejected before the status lookup, so the flags and
-            ' text boxes keep the values from the previous period.
+            ' A period without FechaHasta is rejected before the status lookup and cleared, so
+            ' accepting asks for a period instead of using the previous period's flags.
             If [Global].Length(e.Selected.Rows(0)("FechaHasta")) = 0 Then
                 ExpertisApp.GenerateMessage("El Período seleccionado no es válido. La Fecha de Cierre es obligatoria.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                AdvPeriodo.Text = String.Empty
                 AdvPeriodo.Focus()
                 Exit Sub
             End If
