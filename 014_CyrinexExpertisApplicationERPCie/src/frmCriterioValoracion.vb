@@ -15,9 +15,9 @@ Public Class frmCriterioValoracion
 
     Public Function AbrirCriterioValoracion() As enumtaValoracion
 
-        Me.ShowDialog()
+        If Me.ShowDialog() <> Windows.Forms.DialogResult.OK Then MCriterio = -1
 
-        ' Closing the window without either button returns whatever MCriterio already holds.
+        ' Closing the window without accepting returns the cancel marker -1.
         Return MCriterio
 
     End Function

@@ -59,6 +59,15 @@
         Assert.AreEqual(200.0, CDbl(dr("ValorA")))
     End Sub
 
+    <Test()> Public Sub CerrarLaVentanaDelNuevoCriterioDeValoracionNoCambiaNada()
+        Dim form As CIMnto = AbrirCierre("2026", 10, New Date(2026, 10, 31))
+        Ayudas.Marcar(form, "IDArticulo", "A4-MESA")
+        ' The user closes the criterion window with its close box, choosing nothing.
+        Dim textos As List(Of String) = Ayudas.Accion(form, "Nuevo Criterio de Valoración", Function(t As String) DialogResult.OK, Sub(f As Form) f.Close())
+        Assert.IsEmpty(textos)
+        Assert.AreEqual(0, CInt(Linea("2026", 10, "A4-MESA", "A4ALM")("CriterioValoracion")))
+    End Sub
+
     <Test()> Public Sub LaPropuestaValoraElStockALaFechaYElCierreSeCierraYSeDeshace()
         Dim form As CIMnto = AbrirCierre("2026", 3, New Date(2026, 3, 31))
         Dim textos As List(Of String) = Ayudas.Accion(form, "Propuesta de Cierre", Function(t As String) DialogResult.OK)
