@@ -183,6 +183,7 @@ Partial Public Class frmDetalleMvto
             If e.Column.Index = .Columns("PrecioA").Index Then
                 If Not IsNumeric(.Value("PrecioA")) Then
                     ExpertisApp.GenerateMessage("Valor no válido.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    e.Cancel = True
                 End If
             End If
         End With
@@ -214,7 +215,7 @@ Partial Public Class frmDetalleMvto
                 Case enumtaValoracion.Ultimo
                     .Cells("PrecioUltimo").FormatStyle = Me.GridDetalle.FormatStyles("PrecioAlmacen")
             End Select
-            If Not .Cells("Activo").Value Then
+            If IsDBNull(.Cells("Activo").Value) OrElse Not .Cells("Activo").Value Then
                 .Cells("PrecioAlmacen").FormatStyle = Me.GridDetalle.FormatStyles("ArticuloNoActivo")
             End If
         End With
@@ -266,13 +267,13 @@ Partial Public Class frmDetalleMvto
     End Sub
 
     ''' <summary>
-    ''' Copies the edited physical stock back into the caller's row first, so the caller sees the
-    ''' new StockFisico. The grid's table is then saved and rebound to the table that Update
-    ''' returns.
+    ''' Commits any pending grid edit and then copies the edited physical stock back into the
+    ''' caller's row, so the caller sees the new StockFisico. The grid's table is then saved and
+    ''' rebound to the table that Update returns.
     ''' </summary>
     Private Sub ActualizarMovimiento()
-        mRowData("StockFisico") = Me.GridDetalle.GetRow().DataRow("StockFisico")
         Me.GridDetalle.Update()
+        mRowData("StockFisico") = Me.GridDetalle.GetRow().DataRow("StockFisico")
         If Not Me.GridDetalle.DataSource Is Nothing AndAlso Me.GridDetalle.RowCount > 0 Then
             Me.Cursor = Cursors.WaitCursor
             Dim ciDetalle As New CierreInventarioDetalle
