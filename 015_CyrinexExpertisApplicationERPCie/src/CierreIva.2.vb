@@ -266,7 +266,7 @@ Partial Public Class CierreIva
                     If Not IsNothing(dtSaldo) AndAlso dtSaldo.Rows.Count > 0 Then
                         ' If no balance row comes back, mvarSaldo stays at 0, and so does the
                         ' proposed offset.
-                        mvarSaldo = dtSaldo.Rows(0).Item("SaldoA")
+                        mvarSaldo = Nz(dtSaldo.Rows(0).Item("SaldoA"), 0)
                     End If
                     nbxSaldoDeudor.Value = mvarSaldo
                     ' Offset rule: only when the IVA difference is negative, propose the smaller
