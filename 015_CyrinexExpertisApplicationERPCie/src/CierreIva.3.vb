@@ -357,6 +357,9 @@ Partial Public Class CierreIva
                             (AddressOf FacturaCompraCabecera.RenumerarNFacturaIVA _
                             , New FacturaCompraCabecera.DataRenumerarNFacturaIVA(txtNuevoADIVA.Text, txtNuevoNDIVA.Text, optFechaNum.Checked, facNIVA))
                         Catch ex As Exception
+                            ExpertisApp.GenerateMessage(ex.Message)
+                            Me.Cursor = Cursors.Default
+                            Exit Sub
                         End Try
                     End If
                 Else
