@@ -82,7 +82,7 @@ Partial Public Class CIClientesBloqueados
             ' Only the ellipsis button of the block reason column opens the text dialog; other
             ' column buttons do nothing here.
             Select Case e.Column.Index
-                Case .Columns("TextoBloqueo").Position
+                Case .Columns("TextoBloqueo").Index
                     ' Concatenating an empty string turns an empty cell into "" before it reaches
                     ' the dialog.
                     CargarFormulario(.Value(e.Column.Index) & String.Empty, .Columns(e.Column.Index).Caption, strMotivoBloqueo)
@@ -103,6 +103,7 @@ Partial Public Class CIClientesBloqueados
         frm.ShowDialog()
         ' The reason is only written back on OK; otherwise the caller's value is left untouched.
         If frm.DialogResult = DialogResult.OK Then strMotivoBloqueo = frm.Texto
+        frm.Dispose()
     End Sub
 #End Region
 
