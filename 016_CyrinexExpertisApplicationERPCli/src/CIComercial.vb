@@ -91,7 +91,7 @@ Public Class CIComercial
         dt = NewDatatable.Filter("tbOfertaComercialDetalle", strFiltroArt, Nothing, Nothing, False, False)
 
         If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
-            Dim objValues(dt.Rows.Count) As Object
+            Dim objValues(dt.Rows.Count - 1) As Object
             ' One value is taken per detail row, so an offer with several matching lines repeats
             ' in the list.
             For Each Row As DataRow In dt.Rows
