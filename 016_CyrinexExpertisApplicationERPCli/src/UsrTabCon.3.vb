@@ -309,7 +309,7 @@ Partial Public Class UsrTabCon
                     If [Global].Length(odtCosteStandar.Rows(0)("FechaUltimo")) > 0 Then
                         FwiFechaUltimo.Text = DateValue(odtCosteStandar.Rows(0)("FechaUltimo"))
                     End If
-                    FwiCosteMatUltA.Value = odtCosteStandar.Rows(0)("CosteAcuMatUltA")
+                    FwiCosteMatUltA.Value = odtCosteStandar.Rows(0)("CosteMatUltA")
                     FwiCosteOpeUltA.Value = odtCosteStandar.Rows(0)("CosteOpeUltA")
                     FwiCosteVarUltA.Value = odtCosteStandar.Rows(0)("CosteVarUltA")
                     FwiCosteUltimoA.Value = odtCosteStandar.Rows(0)("CosteUltimoA")
