@@ -29,8 +29,15 @@ Partial Public Class frmDatosEMCS
         ' Appending String.Empty makes a null column show as an empty box.
         txtSynolor.Text = Row("IDCAE") & String.Empty
         txtDuracionTrans.Text = Row("DuracionTransporte") & String.Empty
-        chkDestinatario.Checked = Row("EMCSDestinatario") & String.Empty
-        chkLugarEntrega.Checked = Row("EMCSLugarEntrega") & String.Empty
+        chkDestinatario.Checked = Not IsDBNull(Row("EMCSDestinatario")) AndAlso CBool(Row("EMCSDestinatario"))
+        chkLugarEntrega.Checked = Not IsDBNull(Row("EMCSLugarEntrega")) AndAlso CBool(Row("EMCSLugarEntrega"))
+
+        Me.cbxTipoDestino.DataSource = New EnumData("BdgCodigoTipoDestino")
+        ' Each lookup reads tbEMCSCodigos filtered by TipoCodigo and binds on IDCodigo, so stored
+        ' values must come from that subset.
+        Me.cbxTipoDestinoInter.DataSource = (New BE.DataEngine).Filter("tbEMCSCodigos", New FilterItem("TipoCodigo", 4), Nothing, Nothing, False, False)
+        Me.CmbAutCompDestino.DataSource = (New BE.DataEngine).Filter("tbEMCSCodigos", New FilterItem("TipoCodigo", 6), Nothing, Nothing, False, False)
+        Me.cbxCodigoAduanaIntra.DataSource = (New BE.DataEngine).Filter("tbEMCSCodigos", New FilterItem("TipoCodigo", 9), Nothing, Nothing, False, False)
 
         ' An empty or null column leaves the combo with no selection.
         If Length(Row("TipoDestinoInterno")) > 0 Then
@@ -48,13 +55,6 @@ Partial Public Class frmDatosEMCS
         If Length(Row("EMCSAduanaExportacion")) > 0 Then
             Me.cbxCodigoAduanaIntra.Value = Row("EMCSAduanaExportacion")
         End If
-
-        Me.cbxTipoDestino.DataSource = New EnumData("BdgCodigoTipoDestino")
-        ' Each lookup reads tbEMCSCodigos filtered by TipoCodigo and binds on IDCodigo, so stored
-        ' values must come from that subset.
-        Me.cbxTipoDestinoInter.DataSource = (New BE.DataEngine).Filter("tbEMCSCodigos", New FilterItem("TipoCodigo", 4), Nothing, Nothing, False, False)
-        Me.CmbAutCompDestino.DataSource = (New BE.DataEngine).Filter("tbEMCSCodigos", New FilterItem("TipoCodigo", 6), Nothing, Nothing, False, False)
-        Me.cbxCodigoAduanaIntra.DataSource = (New BE.DataEngine).Filter("tbEMCSCodigos", New FilterItem("TipoCodigo", 9), Nothing, Nothing, False, False)
 
     End Sub
 

@@ -273,6 +273,34 @@
         End Try
     End Sub
 
+    ' An address whose EMCS delivery place tick is empty (null, as on an address just added) opens its
+    ' "Datos EMCS" dialog with the tick cleared.
+    <Test()> Public Sub LosDatosEMCSSeAbrenConLaMarcaVacia()
+        Dim bodegas As String = Parametro("BODEGAS", "1")
+        Dim d As New ClienteDireccion
+        Dim dt As DataTable = d.SelOnPrimaryKey(160001)
+        dt.Rows(0)("EMCSLugarEntrega") = DBNull.Value
+        d.Update(dt)
+        Try
+            Dim direcciones As Grid = Campo(Of Grid)(Abrir("C016CLI"), "jngDirecciones")
+            direcciones.Row = 0
+            Dim accion As Cyrinex.Expertis.Engine.UI.Action = direcciones.Actions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(a) a.ActionName = "Datos EMCS")
+            Dim marcas As New List(Of Boolean)
+            Dim textos As List(Of String) = Global.Expertis.ScreenSupport.Pantallas.Responder(Sub() accion.ActionSub.Invoke(),
+                Function(f As Form, texto As String) As DialogResult
+                    If f.Name = "frmDatosEMCS" Then marcas.Add(Campo(Of Cyrinex.Expertis.Engine.UI.CheckBox)(f, "chkLugarEntrega").Checked)
+                    Return DialogResult.Cancel
+                End Function)
+            Assert.AreEqual({False}, marcas.ToArray(), String.Join(" | ", textos))
+        Finally
+            Global.Expertis.ScreenSupport.Pantallas.Cerrar()
+            Restaurar("BODEGAS", bodegas)
+            dt = d.SelOnPrimaryKey(160001)
+            dt.Rows(0)("EMCSLugarEntrega") = False
+            d.Update(dt)
+        End Try
+    End Sub
+
     ' The client types' screen (MTIPOCLIENTE) offers the reasons of no insurance in its grid's
     ' drop-down and saves a new type with the one chosen.
     <Test()> Public Sub MntoTiposClienteGuardaElMotivoNoAsegurado()
