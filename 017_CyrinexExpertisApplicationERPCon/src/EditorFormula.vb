@@ -485,7 +485,9 @@ Public Class EditorFormula
         Else
             Dim ojccLast As Integer = texto.IndexOf("""", tabLastIndex)
             Dim ojccFirst As Integer = texto.IndexOf("""", ojccLast + 1)
-            strTabla = texto.Substring(ojccLast + 1, ojccFirst - ojccLast - 1)
+            If ojccLast >= 0 AndAlso ojccFirst > ojccLast Then
+                strTabla = texto.Substring(ojccLast + 1, ojccFirst - ojccLast - 1)
+            End If
         End If
         Return strTabla
     End Function

@@ -31,6 +31,22 @@ Imports Cyrinex.Expertis.Business.Configurador
         End Try
     End Sub
 
+    ' The formula editor's table characteristic menu, with a table named but its closing quote not yet
+    ' typed, opens no search and leaves the formula as it is.
+    <Test()> Public Sub CaracteristicaDeTablaConLaTablaSinCerrarNoFalla()
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Abrir("FORMULAS", "C17F1")
+        Try
+            Dim editor As System.Windows.Forms.Control = Pantallas.Control(Of System.Windows.Forms.Control)(form, "EditorFormula1")
+            Dim rtb As System.Windows.Forms.RichTextBox = Pantallas.Campo(Of System.Windows.Forms.RichTextBox)(editor, "rtbFormula")
+            rtb.Text = "C17F1 = TABLA(""T1"
+            rtb.SelectionStart = rtb.Text.Length
+            Pantallas.SinMensajes(Sub() Pantallas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(editor, "mnuCaractTabla").PerformClick())
+            Assert.AreEqual("C17F1 = TABLA(""T1", rtb.Text)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoCaracteristicaConfigMuestraLaCaracteristicaYGuardaSuInversion()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = Abrir("CFGCARACT", "C17ANCHO")
         Try
