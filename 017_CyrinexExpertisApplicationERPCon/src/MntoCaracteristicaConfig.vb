@@ -59,6 +59,7 @@ Public Class MntoCaracteristicaConfig
                 Me.GotoRecord(DataProviderActions.Current, New StringFilterItem("IDCaracteristica", frm.IDCaracteristica), Nothing)
             End If
         End If
+        frm.Dispose()
 
     End Sub
 
