@@ -144,7 +144,7 @@ Public Class MntoEstructuraConfig
 
         ' Grids are emptied with DataSource = Nothing on navigation and on node selection, so a
         ' grid with no rows loaded opens nothing.
-        If Not IsNothing(oGrid.DataSource) Then
+        If Not IsNothing(oGrid) AndAlso Not IsNothing(oGrid.DataSource) Then
             AbrirMntoCaracteristica(CStr(oGrid.Value(campoClave)))
         End If
 
