@@ -305,7 +305,7 @@ Partial Public Class MntoEvaluador
         mdblPrecioBase = 0
         ' Structure, route and base price are kept only with Cargar Estructura checked.
         ' Guardar1_Click refuses to run until mdtEstructura or GridRutas has been set here.
-        If chkLoadEstructura.Checked Then
+        If chkLoadEstructura.Checked AndAlso data IsNot Nothing AndAlso data.EvaluacionCorrecta Then
             mdtEstructura = data.EstructuraFinal
             mdblPrecioBase = data.PrecioBase
 
@@ -333,7 +333,7 @@ Partial Public Class MntoEvaluador
         End If
         ' An evaluation generates at most one item. A further item needs a new evaluation, for
         ' example one made with CopiarEvaluacion.
-        If CurrentRow("Estado") = EnumEstadoEvaluador.GenerarArticulo Then
+        If CurrentRow IsNot Nothing AndAlso CurrentRow("Estado") = EnumEstadoEvaluador.GenerarArticulo Then
             ExpertisApp.GenerateMessage("Ya se ha generado el Artículo. Si desea generar un nuevo Artículo, debe crear una nueva evaluación.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
