@@ -101,14 +101,15 @@ Public Class MntoFamiliaConfig
         With GridCaracteristicas
             Select Case e.Column.Key
                 Case "Nota"
-                    Dim f As New CommonClasses.FormularioTexto
-                    ' Appending String.Empty turns a null note into "", so the comparison works,
-                    ' and the cell is only set when the text changed.
-                    f.Texto = .Value("Nota") & String.Empty
-                    f.ShowDialog()
-                    If (.Value("Nota") & String.Empty) <> f.Texto Then
-                        .SetValue("Nota", f.Texto)
-                    End If
+                    Using f As New CommonClasses.FormularioTexto
+                        ' Appending String.Empty turns a null note into "", so the comparison works,
+                        ' and the cell is only set when the text changed.
+                        f.Texto = .Value("Nota") & String.Empty
+                        f.ShowDialog()
+                        If Not String.Equals(.Value("Nota") & String.Empty, f.Texto, System.StringComparison.Ordinal) Then
+                            .SetValue("Nota", f.Texto)
+                        End If
+                    End Using
             End Select
         End With
 
