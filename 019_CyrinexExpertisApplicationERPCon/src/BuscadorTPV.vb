@@ -331,6 +331,10 @@ Public Class BuscadorTPV
 
         Next
 
+        If String.IsNullOrEmpty(MTextoMontado) Then
+            Return MLstResult
+        End If
+
         'Generamos el Filtro
         Dim MFiltro As Filter = New Filter(FilterUnionOperator.Or)
 
@@ -347,8 +351,8 @@ Public Class BuscadorTPV
             SBuscar &= " AND " & Me.MFilterResult.Compose(New Cyrinex.Expertis.Engine.AdoFilterComposer)
         End If
 
-        ' The whole input becomes one filter string, so the returned list always holds exactly one
-        ' element.
+        ' The whole input becomes one filter string, so the returned list holds exactly one
+        ' element, or none when no piece was kept.
         MLstResult.Add(SBuscar)
 
         Return MLstResult
@@ -393,6 +397,12 @@ Public Class BuscadorTPV
         Next
         Return sb.ToString
     End Function
+
+    Private Sub QuitarCartel(ByVal cartel As Control)
+        Dim MFont As Font = cartel.Font
+        cartel.Dispose()
+        MFont.Dispose()
+    End Sub
 
     Private Sub Clear()
         Me.TxtBuscar.Text = String.Empty
@@ -523,6 +533,7 @@ Public Class BuscadorTPV
             For Each MControl As Control In Me.TxtBuscar.Controls
                 If TypeOf MControl Is Cyrinex.Expertis.Engine.UI.Label Then
                     Me.TxtBuscar.Controls.Remove(MControl)
+                    Me.QuitarCartel(MControl)
                     ' Leaving the loop right after Remove avoids going on over a collection that
                     ' has just changed. Only the first label is removed.
                     Exit For
@@ -532,6 +543,9 @@ Public Class BuscadorTPV
             For Each MControl As Control In Me.PnlSearch.Controls
                 If TypeOf MControl Is Cyrinex.Expertis.Engine.UI.Button Then
                     If CType(MControl, Cyrinex.Expertis.Engine.UI.Button).Controls.Count > 0 Then
+                        Do While CType(MControl, Cyrinex.Expertis.Engine.UI.Button).Controls.Count > 0
+                            Me.QuitarCartel(CType(MControl, Cyrinex.Expertis.Engine.UI.Button).Controls(0))
+                        Loop
                         CType(MControl, Cyrinex.Expertis.Engine.UI.Button).Controls.Clear()
                     End If
                 End If
@@ -542,6 +556,7 @@ Public Class BuscadorTPV
                 For Each MControl As Control In Me.GrdResult.Controls
                     If TypeOf MControl Is Cyrinex.Expertis.Engine.UI.Label Then
                         Me.GrdResult.Controls.Remove(MControl)
+                        Me.QuitarCartel(MControl)
                         Exit For
                     End If
                 Next

@@ -74,4 +74,26 @@
         Assert.IsTrue(IsDBNull(fila("IDDireccion")))
     End Sub
 
+    ''' <summary>
+    ''' The till's finder (BuscadorTPV) set up as the seller search sets it, without special characters:
+    ''' a text with no letter or digit finds nothing, rather than listing every operator.
+    ''' </summary>
+    <Test()> Public Sub ElBuscadorSinLetrasNiDigitosNoListaTodo()
+        Dim frm As New Cyrinex.Expertis.Application.ERP.ControlCaja.BuscadorTPV
+        frm.EntityName = "Operario"
+        frm.ViewName = "tbMaestroOperario"
+        frm.GridCols = New List(Of Cyrinex.Expertis.Application.ERP.ControlCaja.DataGrdColInfo) From {
+            New Cyrinex.Expertis.Application.ERP.ControlCaja.DataGrdColInfo("IDOperario", "Vendedor", 150, True)}
+        frm.FindCols = New List(Of String) From {"IDOperario", "DescOperario"}
+        frm.CampoReferencia = "IDOperario"
+        Try
+            frm.Show()
+            Pantallas.Campo(Of System.Windows.Forms.Control)(frm, "TxtBuscar").Text = "¿?"
+            frm.GetType().GetMethod("Search", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+            Assert.AreEqual(0, Pantallas.Campo(Of Janus.Windows.GridEX.GridEX)(frm, "GrdResult").RowCount)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
