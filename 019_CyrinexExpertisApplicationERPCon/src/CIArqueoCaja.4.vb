@@ -452,10 +452,9 @@ Partial Public Class CIArqueoCaja
             ' gives 60; cash total is 320 - 60 = 260.
             .NtbTotalEfectivo.Value = .NtbSaldoEfectivoCaja.Value - .NtbComprasEfectivo.Value
 
-            ' Whatever is not cash or card. Example: total sales 500, cash total 260, card 150
-            ' gives 500 - 410 = 90. Because cash total has expenses removed and movements added,
-            ' these also affect this figure.
-            .NtbOtrasVentas.Value = .NtbTotalVentas.Value - (.NtbTotalEfectivo.Value + .NtbVtasTarjeta.Value)
+            ' Whatever is not cash or card. Example: total sales 500, cash sales 300, card 150
+            ' gives 500 - 450 = 50. Expenses and till movements do not affect this figure.
+            .NtbOtrasVentas.Value = .NtbTotalVentas.Value - (.NtbVtasEfectivo.Value + .NtbVtasTarjeta.Value)
 
 
             ' Computed again because NtbTotalEfectivo only gets its value for this run two lines
