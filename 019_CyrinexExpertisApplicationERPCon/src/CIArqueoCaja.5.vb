@@ -110,10 +110,10 @@ Partial Public Class CIArqueoCaja
         dblSumCierre = GrdAlbaranesRes.GetTotal(GrdAlbaranesRes.Columns("Importe"), Janus.Windows.GridEX.AggregateFunction.Sum)
         dblSumCierre = dblSumCierre + GrdFacturasRes.GetTotal(GrdFacturasRes.Columns("ImpTotal"), Janus.Windows.GridEX.AggregateFunction.Sum)
 
-        ' A difference is flagged whenever delivery note Importe plus invoice ImpTotal is not
-        ' exactly equal to NtbTotalVentas. For example, 120.50 + 30.00 against 150.50 shows no
+        ' A difference is flagged whenever delivery note Importe plus invoice ImpTotal, rounded
+        ' to cents, is not equal to NtbTotalVentas. For example, 120.50 + 30.00 against 150.50 shows no
         ' mark.
-        If dblSumCierre <> NtbTotalVentas.Value Then
+        If Math.Round(dblSumCierre, 2) <> Math.Round(CDbl(NtbTotalVentas.Value), 2) Then
             blnHayDiferencia = True
         End If
 
@@ -185,11 +185,11 @@ Partial Public Class CIArqueoCaja
         Dim dt As DataTable
 
         ' Stored balances are read only when the range is a single day. The lookup filters on
-        ' Today, so the row used is the current day's TPVCaja row, whatever day is selected.
+        ' the selected day, so the row used is that day's TPVCaja row.
         If DateTime.Compare(Me.ClbFechaAlbDesde.Value, Me.ClbFechaAlbHasta.Value) = 0 Then
             Dim f As New Filter
             f.Add("IDTPV", FilterOperator.Equal, Me.CmbTPV.Text)
-            f.Add("Fecha", FilterOperator.Equal, Today.Date)
+            f.Add("Fecha", FilterOperator.Equal, Me.ClbFechaAlbDesde.Value)
 
             dt = New TPVCaja().Filter(f)
 

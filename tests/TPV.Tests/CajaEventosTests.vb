@@ -55,6 +55,37 @@
     End Sub
 
     ''' <summary>
+    ''' The cash count by sales of the till C019 for yesterday, a single past day: its summary shows the
+    ''' opening and closing balances of yesterday's session (55 and 66), not today's.
+    ''' </summary>
+    <Test()> Public Sub ArqueoPorVentasDeUnDiaPasadoMuestraLosSaldosDeEseDia()
+        Dim caja As New Cyrinex.Expertis.Business.TPV.TPVCaja
+        Dim sesion As DataTable = caja.AddNewForm()
+        sesion.Rows(0)("IDTPV") = "C019"
+        sesion.Rows(0)("IDCentroGestion") = "TPV086"
+        sesion.Rows(0)("Fecha") = Date.Today.AddDays(-1)
+        sesion.Rows(0)("SaldoInicial") = 55
+        sesion.Rows(0)("SaldoFinal") = 66
+        sesion.Rows(0)("Cerrado") = True
+        caja.Update(sesion)
+        Dim ID As Integer = CInt(sesion.Rows(0)("ID"))
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMntoBase = DirectCast(Pantallas.Abrir("TPVARQUEOV"), Cyrinex.Expertis.Engine.UI.CIMntoBase)
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvCentroGestion").Value = "TPV086"
+            Pantallas.Campo(Of System.Windows.Forms.Control)(form, "CmbTPV").Text = "C019"
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbDesde").Value = Date.Today.AddDays(-1)
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(form, "ClbFechaAlbHasta").Value = Date.Today.AddDays(-1)
+            Dim tab As Janus.Windows.UI.Tab.UITab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITab)(form, "tbCtlArqueo")
+            tab.SelectedTab = tab.TabPages("tbResumenEco")
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Assert.AreEqual(55, CDbl(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "NtbSaldoInicialCaja").Value), 0.0001)
+            Assert.AreEqual(66, CDbl(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "NtbSaldoFinalCaja").Value), 0.0001)
+        Finally
+            caja.Delete(caja.SelOnPrimaryKey(ID))
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The sales control's seller search offers the till's sellers only, and the seller chosen is
     ''' also the ticket's till seller.
     ''' </summary>
