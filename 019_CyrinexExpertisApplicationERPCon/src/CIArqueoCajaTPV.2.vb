@@ -127,13 +127,10 @@ Partial Public Class CIArqueoCajaTPV
 
                         ' False selects the day summary. The closure action passes True for the
                         ' same call.
-                        MTicket = TicketResumenCierre.ImprimirOPOS(InfoImprimirTicket, False)
-
-
-                        ' MTicket must be assigned before Start, because the thread reads the
-                        ' field rather than taking the ticket as an argument.
-                        Dim T As New Thread(AddressOf EnviarImpresora)
-                        T.Start()
+                        ' The ticket travels as the thread argument and is copied to MTicket
+                        ' under a lock on the background thread.
+                        Dim T As New Thread(AddressOf EnviarImpresoraTicket)
+                        T.Start(TicketResumenCierre.ImprimirOPOS(InfoImprimirTicket, False))
 
                     Else
 
@@ -229,11 +226,8 @@ Partial Public Class CIArqueoCajaTPV
 
                         If New Cyrinex.Expertis.Business.General.Parametro().TPVTicketsOPOS Then
 
-                            MTicket = TicketResumenCierre.ImprimirOPOS(InfoImprimirTicket, True)
-
-
-                            Dim T As New Thread(AddressOf EnviarImpresora)
-                            T.Start()
+                            Dim T As New Thread(AddressOf EnviarImpresoraTicket)
+                            T.Start(TicketResumenCierre.ImprimirOPOS(InfoImprimirTicket, True))
 
                         Else
 
@@ -332,10 +326,15 @@ Partial Public Class CIArqueoCajaTPV
 
         ' Encoding.Default is the system ANSI code page. The file must be written in that
         ' encoding, or accented characters print wrongly.
-        Dim sr As New StreamReader(sNombreFichero & ".txt", System.Text.Encoding.Default)
+        If Not sender Is mDocTicket Then
+            Dim sr As New StreamReader(sNombreFichero & ".txt", System.Text.Encoding.Default)
 
-        Dim strPrintData As String = sr.ReadToEnd
-        sr.Close()
+            mTextoTicket = sr.ReadToEnd
+            sr.Close()
+            mDocTicket = sender
+        End If
+
+        Dim strPrintData As String = mTextoTicket
 
         ' charsFit receives how many characters fit inside the margin bounds with the same font
         ' and format used for drawing.
@@ -344,6 +343,7 @@ Partial Public Class CIArqueoCajaTPV
         e.Graphics.DrawString(strPrintData, fuente, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
 
         strPrintData = strPrintData.Substring(charsFit)
+        mTextoTicket = strPrintData
 
         e.HasMorePages = strPrintData.Length > 0
 
@@ -352,8 +352,7 @@ Partial Public Class CIArqueoCajaTPV
 
     ''' <summary>
     ''' Runs on a background thread so opening and writing to the receipt printer does not block the
-    ''' form. It reads MTicket only when it runs, so a second print started before then replaces the
-    ''' ticket this thread sends.
+    ''' form. It reads MTicket, which EnviarImpresoraTicket sets under a lock just before the call.
     ''' </summary>
     Protected Overridable Sub EnviarImpresora()
 
@@ -363,14 +362,28 @@ Partial Public Class CIArqueoCajaTPV
             Dim objImpresora As New Impresora
 
             objImpresora.Open(1000)
-            objImpresora.Imprimir(MTicket.ToString, Nothing)
-            objImpresora.Cortar(90)
-            objImpresora.close()
+            Try
+                objImpresora.Imprimir(MTicket.ToString, Nothing)
+                objImpresora.Cortar(90)
+            Finally
+                objImpresora.close()
+            End Try
 
         Catch ex As Exception
         End Try
 
 
+    End Sub
+
+    Private ReadOnly mBloqueoImpresora As New Object
+    Private mDocTicket As Object
+    Private mTextoTicket As String
+
+    Private Sub EnviarImpresoraTicket(ByVal ticket As Object)
+        SyncLock mBloqueoImpresora
+            MTicket = ticket
+            EnviarImpresora()
+        End SyncLock
     End Sub
 
 #End Region
