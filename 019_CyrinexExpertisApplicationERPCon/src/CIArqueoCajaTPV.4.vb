@@ -34,8 +34,9 @@ Partial Public Class CIArqueoCajaTPV
                 ' The sync filter is keyed on MIDMaquina, while the count dialog later receives
                 ' CmbTPV.Text as the machine ID.
                 Dim selMaquina As New ParametrosConexionLocalTPV.DataFilMaquinaSinc(CType(AdvCentroGestion.Value, String), MIDMaquina, 0)
+                Dim dtPrmLocal As dataConexionLocalTPV = Nothing
                 Try
-                    Dim dtPrmLocal As dataConexionLocalTPV = New ParametrosConexionLocalTPV().LoadParametrosMaquinaSincTPV(selMaquina)
+                    dtPrmLocal = New ParametrosConexionLocalTPV().LoadParametrosMaquinaSincTPV(selMaquina)
                     ' Syncing runs only when the last sync is earlier than the selected date and
                     ' local sync is enabled. Otherwise the local database is used as it stands.
                     If dtPrmLocal.FechaUltimaSincronizacion < Nz(ClbFechaAlbDesde.Value, Nothing) And dtPrmLocal.SincronizarBDLocal Then
@@ -92,9 +93,9 @@ Partial Public Class CIArqueoCajaTPV
                                                         End If
                                                     End If
                                                 End If
-                                                ' Unlike the currency lookup, this does not fall
-                                                ' back to today when the date is empty.
-                                                dtTPV.FechaAlbaran = CType(ClbFechaAlbDesde.Value, Date)
+                                                ' Like the currency lookup, this falls back to
+                                                ' today when the date is empty.
+                                                dtTPV.FechaAlbaran = CType(Nz(ClbFechaAlbDesde.Value, Today), Date)
                                                 dtTPV.IDMoneda = IDMoneda
                                                 frmRecuento.SelDataTPV = dtTPV
                                                 ' Execute refreshes or saves only after a confirmed
@@ -143,7 +144,7 @@ Partial Public Class CIArqueoCajaTPV
                                                 End If
                                             End If
                                         End If
-                                        dtTPV.FechaAlbaran = CType(ClbFechaAlbDesde.Value, Date)
+                                        dtTPV.FechaAlbaran = CType(Nz(ClbFechaAlbDesde.Value, Today), Date)
                                         dtTPV.IDMoneda = IDMoneda
                                         frmRecuento.SelDataTPV = dtTPV
                                         If frmRecuento.ShowDialog() = DialogResult.OK Then
@@ -183,7 +184,7 @@ Partial Public Class CIArqueoCajaTPV
                                             End If
                                         End If
                                     End If
-                                    dtTPV.FechaAlbaran = CType(ClbFechaAlbDesde.Value, Date)
+                                    dtTPV.FechaAlbaran = CType(Nz(ClbFechaAlbDesde.Value, Today), Date)
                                     dtTPV.IDMoneda = IDMoneda
                                     frmRecuento.SelDataTPV = dtTPV
                                     If frmRecuento.ShowDialog() = DialogResult.OK Then
@@ -197,11 +198,15 @@ Partial Public Class CIArqueoCajaTPV
                         End If
                     End If
                 Catch ex As Exception
-                    ' Any exception raised anywhere in the Try block ends up here and is not shown
-                    ' to the user. That includes failures while loading parameters, syncing or
-                    ' copying tickets, and also errors from the dialog or Execute. The count flow
-                    ' then runs again from the same selections, with no sync or copy. This is the
+                    ' Once the local parameters are loaded, an exception (syncing, copying
+                    ' tickets, the dialog or Execute) is shown to the user and the count is not
+                    ' opened again. Only a till whose local parameters cannot be loaded (no
+                    ' disconnected mode configured) runs the count flow here. This is the
                     ' fourth copy of the flow, so edits to it must be repeated in all four.
+                    If Not dtPrmLocal Is Nothing Then
+                        ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     If Length(CmbCierres.Value) > 0 Then
                         Dim rowsCierre() As DataRow = CType(CmbCierres.DataSource, DataTable).Select("ID = " & CmbCierres.Value)
                         If rowsCierre.Length > 0 Then
@@ -226,7 +231,7 @@ Partial Public Class CIArqueoCajaTPV
                                         End If
                                     End If
                                 End If
-                                dtTPV.FechaAlbaran = CType(ClbFechaAlbDesde.Value, Date)
+                                dtTPV.FechaAlbaran = CType(Nz(ClbFechaAlbDesde.Value, Today), Date)
                                 dtTPV.IDMoneda = IDMoneda
                                 frmRecuento.SelDataTPV = dtTPV
                                 If frmRecuento.ShowDialog() = DialogResult.OK Then
