@@ -32,6 +32,7 @@ Partial Public Class CIArqueoCajaTPV
                 End Try
             End If
         End If
+        fConfConLocal.Dispose()
     End Sub
 #End Region
 
@@ -74,11 +75,13 @@ Partial Public Class CIArqueoCajaTPV
         fConfSinc.Fecha = CDate(Me.ClbFechaCierre.Value)
         If fConfSinc.LoadForm() = DialogResult.OK Then
             FilMaquinaSincParam = New ParametrosConexionLocalTPV.DataFilMaquinaSinc(CStr(Me.AdvCentroGestion.Value), MIDMaquina, fConfSinc.IDCierre)
+            fConfSinc.Dispose()
             TotalAlbaranes = ExpertisApp.ExecuteTask(Of Business.TPV.ParametrosConexionLocalTPV.DataFilMaquinaSinc, Integer)(AddressOf SincronizacionTPV.CopiarAlbaranesLocales, FilMaquinaSincParam.ParaSincronizacion())
             Return TotalAlbaranes
         End If
         ' Cancelling the closing dialog counts as zero tickets copied, and that 0 is what the
         ' message reports.
+        fConfSinc.Dispose()
         Return 0
     End Function
 #End Region
@@ -195,8 +198,10 @@ Partial Public Class CIArqueoCajaTPV
             End If
         End If
 
-        Fuente = New Font("Verdana", 10, FontStyle.Bold)
-        Me.LblCierre.Font = Fuente
+        If Me.LblCierre.Font.Name <> "Verdana" OrElse Me.LblCierre.Font.Size <> 10 OrElse Not Me.LblCierre.Font.Bold Then
+            Fuente = New Font("Verdana", 10, FontStyle.Bold)
+            Me.LblCierre.Font = Fuente
+        End If
         Me.LblCierre.ForeColor = Color.Green
         ' The label shows only when the selected closing exists with the Cerrado flag set.
         Me.LblCierre.Visible = CierreCaja
