@@ -105,11 +105,11 @@ Public Class CIGenerarTransferencia
                             If SortSolicitudes.ContainsKey(row.Item("IDSolicitud")) Then
                                 Dim newRowSelect As DataRow
                                 newRowSelect = dt.NewRow()
-                                ' The zero is written to the grid row itself before it is copied.
-                                row("CantidadATransferir") = 0
                                 ' ItemArray is copied by position, so dt must have the same
                                 ' columns in the same order as the grid table.
                                 newRowSelect.ItemArray = row.ItemArray
+                                ' The zero is written to the copy only, so the grid row keeps its quantity.
+                                newRowSelect("CantidadATransferir") = 0
                                 dt.Rows.Add(newRowSelect)
                             End If
 
