@@ -57,6 +57,7 @@ Public Class ConnectionTPV
         ' missing, both paths stay Nothing.
         If File.Exists(CONFIG_FILE_TPV_DESCONECTADO) Then
             lFileStream = New FileStream(CONFIG_FILE_TPV_DESCONECTADO, FileMode.Open, FileAccess.Read)
+            Try
             lXmlTextReader = New XmlTextReader(lFileStream)
             ' With no resolver, the reader does not fetch external DTDs or entities.
             lXmlTextReader.XmlResolver = Nothing
@@ -74,8 +75,10 @@ Public Class ConnectionTPV
                 End If
             End While
 
-            lFileStream.Close()
-            lXmlTextReader.Close()
+            Finally
+                lFileStream.Close()
+                If lXmlTextReader IsNot Nothing Then lXmlTextReader.Close()
+            End Try
 
         End If
 
