@@ -82,7 +82,7 @@ Partial Public Class ControlVentas
                         Dim dt As New DataPrcActualizarFactura(rst, enumTipoFactura.Normal)
 
                         Dim rstUPDATE As ResultFacturacion = bs.RunProcess(GetType(PrcActualizarFactura), dt)
-                        CommonMembers.TratarLog(rstUPDATE.Log, enumTipoDocumentoCreado.FacturaVenta, False, False, Nothing)
+                        If rstUPDATE IsNot Nothing Then CommonMembers.TratarLog(rstUPDATE.Log, enumTipoDocumentoCreado.FacturaVenta, False, False, Nothing)
                         If Not (rstUPDATE Is Nothing OrElse rstUPDATE.Log Is Nothing OrElse rstUPDATE.Log.CreatedElements Is Nothing OrElse rstUPDATE.Log.CreatedElements.Length <= 0) Then
 
                             ' Accounting, display and saving only happen when at least one invoice
