@@ -605,6 +605,9 @@ Partial Public Class ControlVentas
         appGraphics.Dispose()
         appGraphics = Nothing
 
+        imgOrigImage.Dispose()
+        memImage.Dispose()
+
         Return imgNewImage
     End Function
 
