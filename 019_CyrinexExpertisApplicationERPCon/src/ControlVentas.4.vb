@@ -25,10 +25,19 @@ Partial Public Class ControlVentas
 
             ' Handlers are removed before clearing so the discarded buttons no longer call
             ' ProcesoLoadButtons. Controls.Clear does not dispose them.
+            Dim Botones(FlowPnlArticulos.Controls.Count - 1) As Control
+            FlowPnlArticulos.Controls.CopyTo(Botones, 0)
             For Each Boton As ctrlButton In FlowPnlArticulos.Controls
                 RemoveHandler Boton.CargarDatos, AddressOf ProcesoLoadButtons
             Next
             FlowPnlArticulos.Controls.Clear()
+            ' Buttons without a photo (OBtn.Tag set) carry a font created in this method.
+            For Each Boton As ctrlButton In Botones
+                Dim FntBoton As Drawing.Font = Nothing
+                If Boton.Tag IsNot Nothing Then FntBoton = Boton.Controls("BtnImage").Font
+                Boton.Dispose()
+                If FntBoton IsNot Nothing Then FntBoton.Dispose()
+            Next
         End If
 
         Dim Dt As DataTable = New DataEngine().Filter("vFrmMntoTPVImgArticulo", New FilterItem("IDFamilia", FilterOperator.Equal, StrIDFamilia))
