@@ -39,7 +39,7 @@ Partial Public Class ControlVentas
             End With
             FileClose(num)
 
-            Shell("print /d:lpt1 c:\temp\escapes.txt", AppWinStyle.NormalFocus)
+            Shell("print /d:lpt1 c:\temp\escapes.txt", AppWinStyle.NormalFocus, True)
             IO.File.Delete("c:\temp\escapes.txt")
 
         End If
@@ -189,6 +189,7 @@ Partial Public Class ControlVentas
                 System.IO.File.Delete(Filename & ".txt")
             End If
             f = New System.IO.StreamWriter(Filename & ".txt", True, System.Text.Encoding.Default)
+            Try
             f.WriteLine()
             f.WriteLine(String.Format("{0,-23}", dttickettpv.Rows(0).Item("DescEmpresa"), 23))
             f.WriteLine(String.Format("{0,-26}", dttickettpv.Rows(0).Item("Direccion"), 26))
@@ -260,7 +261,9 @@ Partial Public Class ControlVentas
             f.WriteLine()
             f.WriteLine()
             f.WriteLine()
-            f.Close()
+            Finally
+                f.Close()
+            End Try
 
             Dim doc As New Printing.PrintDocument
             ' Se indican ajustes del documento
@@ -311,6 +314,7 @@ Partial Public Class ControlVentas
         e.Graphics.MeasureString(texto, font, e.MarginBounds.Size, System.Drawing.StringFormat.GenericTypographic, caracteresImpresos, lineasImprimidas)
         ' Imprime contenido que cabe en la página
         e.Graphics.DrawString(texto, font, System.Drawing.Brushes.Black, e.MarginBounds, System.Drawing.StringFormat.GenericTypographic)
+        font.Dispose()
         ' Elimina del texto la parte impresa
         texto = texto.Substring(caracteresImpresos)
         ' Indica si quedan más páginas
