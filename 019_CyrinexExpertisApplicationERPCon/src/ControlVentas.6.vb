@@ -29,6 +29,8 @@ Partial Public Class ControlVentas
 
 #Region " Declaraciones "
 
+    Private mStrTicketPendiente As String
+
 #End Region
 
 #Region "Metodos Impresion Tickets"
@@ -130,6 +132,7 @@ Partial Public Class ControlVentas
             p.DefaultPageSettings.Margins.Right = 0
             AddHandler p.PrintPage, AddressOf PrintPageTicketRegalo
             p.DocumentName = filename & ".txt"
+            mStrTicketPendiente = Nothing
             ' PrintDocument.Print raises PrintPage before it returns, so the file is still
             ' there while the handler reads it and can be deleted afterwards.
             p.Print()
@@ -151,15 +154,20 @@ Partial Public Class ControlVentas
         Dim filename As String = ExpertisApp.Path() & "\AlbaranVtaTPVTicketRegalo"
         If Length(MStTPVInfo.CentroGestion) > 0 Then filename = filename & "-" & MStTPVInfo.CentroGestion
         If Length(MStTPVInfo.Caja) > 0 Then filename = filename & "-" & MStTPVInfo.Caja
-        Dim sr As New System.IO.StreamReader(filename & ".txt", System.Text.Encoding.Default)
-        strContent = sr.ReadToEnd()
-        sr.Close()
+        If mStrTicketPendiente Is Nothing Then
+            Dim sr As New System.IO.StreamReader(filename & ".txt", System.Text.Encoding.Default)
+            strContent = sr.ReadToEnd()
+            sr.Close()
+        Else
+            strContent = mStrTicketPendiente
+        End If
         ' intNextChar receives how many characters fit inside MarginBounds. HasMorePages is
         ' set only when text is left over after that count.
         e.Graphics.MeasureString(strContent, FontPrint, e.MarginBounds.Size, StringFormat.GenericTypographic, intNextChar, intNextLine)
         e.Graphics.DrawString(strContent, FontPrint, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
         strContent = strContent.Substring(intNextChar)
         e.HasMorePages = (strContent.Length > 0)
+        mStrTicketPendiente = If(e.HasMorePages, strContent, Nothing)
     End Sub
 
     ''' <summary>
@@ -254,6 +262,7 @@ Partial Public Class ControlVentas
             p.DefaultPageSettings.Margins.Right = 0
             AddHandler p.PrintPage, AddressOf PrintPageTicketVale
             p.DocumentName = filename & ".txt"
+            mStrTicketPendiente = Nothing
             p.Print()
             RemoveHandler p.PrintPage, AddressOf PrintPageTicketVale
             p.Dispose()
@@ -272,13 +281,18 @@ Partial Public Class ControlVentas
         Dim filename As String = ExpertisApp.Path() & "\AlbaranVtaTPVTicketVale"
         If Length(MStTPVInfo.CentroGestion) > 0 Then filename = filename & "-" & MStTPVInfo.CentroGestion
         If Length(MStTPVInfo.Caja) > 0 Then filename = filename & "-" & MStTPVInfo.Caja
-        Dim sr As New System.IO.StreamReader(filename & ".txt", System.Text.Encoding.Default)
-        strContent = sr.ReadToEnd()
-        sr.Close()
+        If mStrTicketPendiente Is Nothing Then
+            Dim sr As New System.IO.StreamReader(filename & ".txt", System.Text.Encoding.Default)
+            strContent = sr.ReadToEnd()
+            sr.Close()
+        Else
+            strContent = mStrTicketPendiente
+        End If
         e.Graphics.MeasureString(strContent, FontPrint, e.MarginBounds.Size, StringFormat.GenericTypographic, intNextChar, intNextLine)
         e.Graphics.DrawString(strContent, FontPrint, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
         strContent = strContent.Substring(intNextChar)
         e.HasMorePages = (strContent.Length > 0)
+        mStrTicketPendiente = If(e.HasMorePages, strContent, Nothing)
     End Sub
 
 #End Region
@@ -368,7 +382,7 @@ Partial Public Class ControlVentas
                 ' Surcharge applies only when the current header row has TieneRE set. It does
                 ' not depend on a flag on each sale line.
                 If Nz(Me.CurrentRow("TieneRE"), 0) Then
-                    TotalRE = TotalRE + ((((ImporteBase) * PorcRE) / 100))
+                    TotalRE = TotalRE + ((((Nz(dr("Importe"), 0)) * PorcRE) / 100))
                 End If
             Next
             Me.NtbImpTotalA.Text = Math.Round((ImporteBase + ImporteIva + TotalRE), 2)
