@@ -36,7 +36,7 @@ Partial Public Class ControlVentas
     Public Sub MostrarLotes()
         If GrdTPV.RowCount = 0 Then Exit Sub
 
-        If RecordsState <> RecordsState.Edited Then
+        If RecordsState = RecordsState.Edited OrElse RecordsState = RecordsState.Added Then
             UpdateData(True)
         End If
 
@@ -68,7 +68,7 @@ Partial Public Class ControlVentas
                 ff.Grid.DataSource = dtLote
                 ff.ShowAllButtonVisible = False
                 If ff.ShowDialog = DialogResult.OK Then
-                    GrdTPV.Value("NumLotesAsignados") = 0
+                    GrdTPV.Value("NumLotesAsignados") = dtLote.Select().Length
                 End If
             Else
                 Dim frmLote As New frmLote
@@ -93,7 +93,7 @@ Partial Public Class ControlVentas
                             dr("Ubicacion") = drProx.Item("Ubicacion")
                             ' The quantity picked per lot is stored as QInterna.
                             dr("QInterna") = drProx.Item("Cantidad")
-                            daLotes.Rows.Add(dr)
+                            daLotes.ImportRow(dr)
                         Next
 
                         Bizz.Update(daLotes)
