@@ -131,7 +131,7 @@ Partial Public Class ControlVentas
         dblQDevuelta = drv(0)("QPendientePromocion") - mQRegaloPromocion
         If dblQDevuelta > 0 Then
           drv(0)("QServida") += mQRegaloPromocion
-          drv(0)("QPendientePromocion") -= GrdTPV.GetValue("QServida")
+          drv(0)("QPendientePromocion") -= mQRegaloPromocion
         ElseIf dblQDevuelta = 0 Then
           drv(0)("QServida") += mQRegaloPromocion
           drv(0)("QPendientePromocion") = 0
@@ -396,6 +396,7 @@ Partial Public Class ControlVentas
                   Next
                   drv1("IDPromocion") = DBNull.Value
                   drv1("IDPromocionLinea") = DBNull.Value
+                  drv1("QPendientePromocion") = 0
                   drvDetalle.Rows.Add(drv1)
                 Else
                   aDrPromo(0)("QPendientePromocion") = Math.Abs(aPendientePromocion)
