@@ -148,7 +148,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
 
                 End If
 
-                MStTPVInfo.DescTipoDocumento = General.RecuperarDescripcionEnumerado("enumTipoDocumento", 0)
+                MStTPVInfo.DescTipoDocumento = General.RecuperarDescripcionEnumerado("enumTipoDocumento", MStTPVInfo.DrCabecera("TipoDocumento"))
                 ULblEstado.Text = General.RecuperarDescripcionEnumerado("enumavcEstadoFactura", CurrentRow("Estado"))
 
                 ' Keeps the current header so the next click takes the Else branch and reuses it
@@ -246,6 +246,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
                     End If
 
                 End If
+                Mfrm.Dispose()
             End If
         End Sub
         ''' <summary>
@@ -376,9 +377,10 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
                                     TicketVale()
                                 End If
 
+                                lblTicketImpreso.Visible = True
+
                             End If
 
-                            lblTicketImpreso.Visible = True
 
                         End If
 
@@ -394,6 +396,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
                     End If
 
                 End If
+                MFrm.Dispose()
             End If
         End Sub
         Private Sub BtnMultFormasPago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMultFormasPago.Click
@@ -437,6 +440,7 @@ Namespace Global.Cyrinex.Lornezo.Application.ERP.ControlCaja
                     End If
 
                 End If
+                Mfrm.Dispose()
             End If
         End Sub
         Private Sub btnPagoPorCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPagoPorCliente.Click
