@@ -223,7 +223,13 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
                         mYScalePoints(2) = mMin + 2 * interval
                         mYScalePoints(3) = mMin + 3 * interval
                         mYScalePoints(4) = mMax
+                        For Each yValue As Double In mYScalePoints
+                            Dim yLabelSize As SizeF = lGraphics.MeasureString( _
+                            Format(yValue, mYLabelFormatString), mLabelFont)
+                            If mxLeftMargin < yLabelSize.Width + 10 Then mxLeftMargin = yLabelSize.Width + 10
+                        Next yValue
                     End If
+                    lGraphics.Dispose()
                 End If ' Data contains valid points
                 Invalidate()
             End Set
@@ -233,8 +239,12 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim lGraphicsPath As Brush
             '1.Dibujamos en la parte posterior el color de fondo y el borde del recuadro del grafico
-            e.Graphics.FillRectangle(New SolidBrush(Color.White), e.ClipRectangle)
-            e.Graphics.DrawRectangle(New Pen(FlatBorderColor), 0, 0, Width - 1, Height - 1)
+            Using backBrush As New SolidBrush(Color.White)
+                e.Graphics.FillRectangle(backBrush, e.ClipRectangle)
+            End Using
+            Using borderPen As New Pen(FlatBorderColor)
+                e.Graphics.DrawRectangle(borderPen, 0, 0, Width - 1, Height - 1)
+            End Using
 
             ' mPointsCount is 0 when every value is NaN or infinite, so only the background and
             ' border are drawn.
@@ -250,15 +260,17 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
                     Dim bottomMargin As Single = cyBottomMargin * 1
                     Dim leftMargin As Single = mxLeftMargin * 1
                     Dim l As Single
-                    l = e.ClipRectangle.Height
+                    l = Me.Height
 
                     '2. Pintamos un recuadro que nos delimita la zona en la cual se va a representar el grafico
+                    Dim framePen As New Pen(FlatBorderColor)
                     e.Graphics.DrawRectangle( _
-                    New Pen(FlatBorderColor), _
+                    framePen, _
                     mxLeftMargin, _
                     cyTopMargin, _
                     Me.Width - (mxLeftMargin + cxRightMargin), _
                     Me.Height - (cyTopMargin + cyBottomMargin))
+                    framePen.Dispose()
 
 
                     ' Pixels per value unit. With Height 255 the plot is 255 - 55 = 200 px tall,
@@ -266,7 +278,7 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
                     yScale = (Me.Height - (cyTopMargin + cyBottomMargin)) / (mMax - mMin)
                     ' Spacing is by array position, including invalid points, so the first and
                     ' last entries sit on the plot edges.
-                    lxScale = (Me.Width - (mxLeftMargin + cxRightMargin)) / (mPoints.Length - 1)
+                    lxScale = (Me.Width - (mxLeftMargin + cxRightMargin)) / Math.Max(mPoints.Length - 1, 1)
 
                     'Recorremos la matriz y dibujamos las lineas de la grafica
                     'y vamos generando al mismtempo un puntero para presentar marcas
@@ -308,6 +320,7 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
                     If InnerPoints.Length > 1 Then
                         e.Graphics.DrawLines(LineColor, InnerPoints)
                     End If
+                    LineColor.Dispose()
 
                     ' draw scale
 
@@ -318,7 +331,7 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
                     'días o con días y meses es que la longitud total de las etiquetas del
                     'grafico sea menor que el ancho  del grafico
 
-                    If e.ClipRectangle.Width > mXLabelTotalLength Then
+                    If Me.Width - (mxLeftMargin + cxRightMargin) > mXLabelTotalLength Then
                         'Dibujamos los LABELS para los días
                         DrawXScale(e.Graphics, mXScalePoints2, scalePen)
                     Else
@@ -359,6 +372,8 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
 
                         e.Graphics.DrawString(mText, mLabelFont, lGraphicsPath, lrect)
                     End If
+                    lGraphicsPath.Dispose()
+                    scalePen.Dispose()
                 End If ' mMax - mMin > 0
             End If ' Data contains valid points
         End Sub
@@ -382,7 +397,7 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
 
             Dim lxScale As Double    'para el eje de las X
 
-            lxScale = (Me.Width - (mxLeftMargin + cxRightMargin)) / (mPoints.Length - 1)
+            lxScale = (Me.Width - (mxLeftMargin + cxRightMargin)) / Math.Max(mPoints.Length - 1, 1)
 
             ' Positions are indexes into Data, so labels appear in increasing x order.
             For index As Integer = 0 To XScalePoints.Length - 1
@@ -542,7 +557,7 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ControlCaja
                 Order = -1
                 Do
                     n = n * 10
-                    If n > 1 Then Exit Do
+                    If n >= 1 Then Exit Do
                     Order = Order - 1
                 Loop
             End If
