@@ -169,7 +169,7 @@ Public Class DataTPV
             .Name = "BtnNuevaVenta"
             .Icon = GetIcon("add2.ico")
             .Text = "Nuevo"
-            .Tag = Keys.F12
+            .Tag = Keys.F2
             .ToolTipText = "F2"
             .UseThemes = True
             .VisualStyle = Janus.Windows.UI.VisualStyle.Office2007

@@ -75,4 +75,22 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Assert.IsFalse(IsDBNull(sesion("HoraHasta")))
     End Sub
 
+    ''' <summary>The till's exit key F12 closes the till (asking for its final count), rather than starting a new sale.</summary>
+    <Test()> Public Sub LaTeclaF12SaleDeLaCaja()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")
+        Dim recuento As Boolean = False
+        Dim textos As List(Of String) = Pantallas.Responder(Sub() form.GetType().GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {System.Windows.Forms.Keys.F12}),
+            Function(f As System.Windows.Forms.Form, texto As String)
+                If TypeOf f Is Caja.frmSaldoFinalCajaTPV Then
+                    recuento = True
+                    Pantallas.Campo(Of NumericTextBox)(f, "NtbSaldoFinal").Value = 100
+                    Pantallas.Campo(Of System.Windows.Forms.Button)(f, "BtnAceptar").PerformClick()
+                    Return f.DialogResult
+                End If
+                Return System.Windows.Forms.DialogResult.OK
+            End Function)
+        Assert.IsTrue(recuento, String.Join(" | ", textos))
+        Assert.IsTrue(form.IsDisposed OrElse Not form.Visible)
+    End Sub
+
 End Class
