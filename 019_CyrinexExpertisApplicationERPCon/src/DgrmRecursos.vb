@@ -365,6 +365,8 @@ Public Class DgrmRecursos
                         End If
                     End If
                 Next
+            Else
+                grf = Nothing
             End If
         End If
 
@@ -500,6 +502,7 @@ Public Class DgrmRecursos
             PaintInitPoint = PointF.Empty
 
             Dim Sh As New Shape(PaintGp)
+            If grf Is Nothing Then grf = New Grafo
             grf.Shapes.Add(Sh)
             PaintGp = Nothing
             PaintPanel.Invalidate()
@@ -533,7 +536,10 @@ Public Class DgrmRecursos
             End If
 
             PaintInitPoint = ptCurr
-            gr.DrawPath(New Pen(Drawing.Color.Lime), PaintGp)
+            Using pn As New Pen(Drawing.Color.Lime)
+                gr.DrawPath(pn, PaintGp)
+            End Using
+            gr.Dispose()
         End If
     End Sub
 #End Region
