@@ -29,7 +29,12 @@ Public Class Display
         'abre el dispositivo
         'adquiere el dispositivo
         oDisplay.Open()
-        oDisplay.Claim(claims)
+        Try
+            oDisplay.Claim(claims)
+        Catch
+            oDisplay.Close()
+            Throw
+        End Try
         oDisplay.DeviceEnabled = True
 
     End Sub
