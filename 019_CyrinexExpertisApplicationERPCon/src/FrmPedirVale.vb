@@ -75,13 +75,14 @@ Partial Public Class frmPedirVale
 #Region " Métodos "
 
     Private Sub ValesPendientes()
-        Dim FrmVal As New frmValesPendientes()
-        FrmVal.ShowDialog()
-        ' An empty Vale means the list was closed without a choice, and the current voucher is
-        ' kept.
-        If FrmVal.Vale <> String.Empty Then
-            Me.AdvVale.Value = FrmVal.Vale
-        End If
+        Using FrmVal As New frmValesPendientes()
+            FrmVal.ShowDialog()
+            ' An empty Vale means the list was closed without a choice, and the current voucher is
+            ' kept.
+            If FrmVal.Vale <> String.Empty Then
+                Me.AdvVale.Value = FrmVal.Vale
+            End If
+        End Using
     End Sub
 
     Private Function Comprobaciones() As Boolean
