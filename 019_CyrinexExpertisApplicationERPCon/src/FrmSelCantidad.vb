@@ -123,7 +123,7 @@ Public Class FrmSelCantidad
             Case "BtnClear"
                 If TxtCantidad.Text.Length > 0 Then
                     TxtCantidad.Text = Strings.Left(TxtCantidad.Text, TxtCantidad.Text.Length - 1)
-                    If TxtCantidad.Text.Length = 0 Then TxtCantidad.Text = "0"
+                    If TxtCantidad.Text.Length = 0 OrElse TxtCantidad.Text = "-" Then TxtCantidad.Text = "0"
                 End If
             Case "BtnAceptar"
                 ' The text converts to Double under the current culture, so the comma works as the

@@ -96,4 +96,24 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The till's quantity keypad (FrmSelCantidad): 5, the sign key and the clear key leave a zero, not a lone
+    ''' minus sign, and the accept key takes it as 0.
+    ''' </summary>
+    <Test()> Public Sub ElTecladoDeCantidadBorradoHastaElSignoAceptaCero()
+        Dim frm As New Cyrinex.Expertis.Application.ERP.ControlCaja.FrmSelCantidad
+        Try
+            frm.Show()
+            For Each boton As String In New String() {"BtnNum5", "BtnSigno", "BtnClear"}
+                Pantallas.Campo(Of System.Windows.Forms.Button)(frm, boton).PerformClick()
+            Next
+            Assert.AreEqual("0", Pantallas.Campo(Of System.Windows.Forms.Control)(frm, "TxtCantidad").Text)
+            Pantallas.Campo(Of System.Windows.Forms.Button)(frm, "BtnAceptar").PerformClick()
+            Assert.AreEqual(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
+            Assert.AreEqual(0, frm.Cantidad)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
