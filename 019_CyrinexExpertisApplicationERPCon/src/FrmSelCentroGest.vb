@@ -333,7 +333,11 @@ Public Class FrmSelCentroGest
                 .DrawImage(img, 0, 0, w, h)
                 .Dispose()
             End With
+            img.Dispose()
+            ms.Dispose()
+            Dim OldImage As Image = Me.PicLogo.Image
             Me.PicLogo.Image = Bm
+            If OldImage IsNot Nothing Then OldImage.Dispose()
         End If
     End Sub
 
@@ -369,6 +373,8 @@ Public Class FrmSelCentroGest
             .DrawImage(img, 0, 0, w, h)
             .Dispose()
         End With
+        img.Dispose()
+        ms.Dispose()
         Return Bm
     End Function
 
@@ -495,7 +501,14 @@ Public Class FrmSelCentroGest
             Dim ctrl As Windows.Forms.Control
             For Each ctrl In Me.PnlConfigData.Controls
                 If TypeOf ctrl Is Cyrinex.Expertis.Engine.UI.Button AndAlso ctrl.Controls.Count > 0 Then
+                    Dim Etiquetas(ctrl.Controls.Count - 1) As Windows.Forms.Control
+                    ctrl.Controls.CopyTo(Etiquetas, 0)
                     ctrl.Controls.Clear()
+                    For Each Etiqueta As Windows.Forms.Control In Etiquetas
+                        Dim FuenteEtiqueta As Font = Etiqueta.Font
+                        Etiqueta.Dispose()
+                        FuenteEtiqueta.Dispose()
+                    Next
                 End If
             Next
         End If
