@@ -44,6 +44,7 @@ Public Module General
         For Each rowAux As DataRow In DtFacturas.Select()
             ' Bloqueamos la factura de venta
             Dim guidAux As Guid = CommonMembers.MarcarRegistro(rowAux.Item("IDFactura"))
+            Try
 
             ' Creamos la información de contabilización
             Dim objOrigen As New Financiero.DataSimulacionContableInfo
@@ -69,11 +70,14 @@ Public Module General
 
                 If outAsientos.NumApuntesGenerados = 0 Then
                     ' Fallo al introducir asientos contables
+                    Throw New Exception("Fallo al introducir asientos contables")
                 End If
             End If
 
+            Finally
             ' Desmarcar registro
             CommonMembers.DesmarcarRegistro(guidAux)
+            End Try
         Next
 
     End Sub
@@ -83,13 +87,14 @@ Public Module General
     ''' </summary>
     Function ValidarParametrosConexionLocal(ByVal dataConfig As dataConexionLocalTPV) As Boolean
         If Length(dataConfig.ServerName) = 0 Then
-            Dim objFConnexionLocal As New frmConfigConexionLocal
+            Using objFConnexionLocal As New frmConfigConexionLocal
             objFConnexionLocal.ConfiguracionMaquina = dataConfig
             If objFConnexionLocal.ShowDialog = DialogResult.OK Then
                 Return True
             Else
                 Return False
             End If
+            End Using
         Else
             Return True
         End If
