@@ -288,8 +288,9 @@ Partial Public Class CIArqueoCaja
                 ' The local connection parameters are looked up for the chosen centre and this
                 ' form's machine, not for the terminal typed in the combo.
                 Dim datosConexion As New ParametrosConexionLocalTPV.DataFilMaquinaSinc(AdvCentroGestion.Value, MIDMaquina, 0)
+                Dim paramConex As dataConexionLocalTPV = Nothing
                 Try
-                    Dim paramConex As dataConexionLocalTPV = New ParametrosConexionLocalTPV().LoadParametrosMaquinaSincTPV(datosConexion)
+                    paramConex = New ParametrosConexionLocalTPV().LoadParametrosMaquinaSincTPV(datosConexion)
                     ' The server is synced into the local database only when the machine asks for
                     ' it and its last sync is older than the start of the delivery-note date
                     ' filter. And evaluates both sides, not just the first.
@@ -348,6 +349,12 @@ Partial Public Class CIArqueoCaja
                         End If
                     End If
                 Catch ex As Exception
+                    ' With the parameters loaded, the error came from the sync, the copy, the
+                    ' count or Execute: it is shown and the count is not opened again.
+                    If Not paramConex Is Nothing Then
+                        ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     Dim oFSaldoFinalCaja As New frmSaldoFinalCaja
                     oFSaldoFinalCaja.IDCaja = CmbTPV.Text 'codigo de la caja
                     oFSaldoFinalCaja.Fecha = ClbFechaAlbDesde.Value 'fecha del cierre de caja
