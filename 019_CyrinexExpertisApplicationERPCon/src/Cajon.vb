@@ -32,7 +32,12 @@ Public Class Cajon
         'abre el dispositivo
         'adquiere el dispositivo
         oCajon.Open()
-        oCajon.Claim(claims)
+        Try
+            oCajon.Claim(claims)
+        Catch
+            oCajon.Close()
+            Throw
+        End Try
         oCajon.DeviceEnabled = True
     End Sub
     ''' <summary>
