@@ -48,7 +48,12 @@ Public Class Impresora
     Public Sub Open(Optional ByVal claims As Int32 = 1000)
 
         oImpresora.Open()
-        oImpresora.Claim(claims)
+        Try
+            oImpresora.Claim(claims)
+        Catch
+            oImpresora.Close()
+            Throw
+        End Try
         oImpresora.DeviceEnabled = True
 
     End Sub
