@@ -293,6 +293,14 @@ Partial Public Class MntoTPV
     End Sub
 
     Protected Overridable Sub ClearHelpLabels()
+        ' The help labels and the fonts AddHelpLabels made for them are disposed, not only removed.
+        For Each oCtrl As Control In New Control() {Me.BtnCliente, Me.TxtCodigo, Me.cboTarifa, Me.GrdTPV}.Concat(Me.FlowMainButtons.Controls.OfType(Of Expertis.Engine.UI.Button)).Concat(Me.PnlInfoCab.Controls.OfType(Of Expertis.Engine.UI.Button))
+            For Each Etiqueta As Expertis.Engine.UI.Label In oCtrl.Controls.OfType(Of Expertis.Engine.UI.Label).ToList()
+                Dim Fuente As Font = Etiqueta.Font
+                Etiqueta.Dispose()
+                Fuente.Dispose()
+            Next
+        Next
         'Botones principales
         For Each oButton As Expertis.Engine.UI.Button In Me.FlowMainButtons.Controls
             If oButton.Controls.Count > 0 Then
