@@ -243,6 +243,12 @@ Partial Public Class MntoTPVPV
 
     Protected Overridable Sub ClearHelpLabels()
         For Each ctrl As Cyrinex.Expertis.Engine.UI.Button In Me.FlowMainButtons.Controls
+            ' The help label and the font AddHelpLabels made for it are disposed, not only removed.
+            For Each lbl As Cyrinex.Expertis.Engine.UI.Label In ctrl.Controls.OfType(Of Cyrinex.Expertis.Engine.UI.Label).ToList()
+                Dim fnt As Font = lbl.Font
+                lbl.Dispose()
+                fnt.Dispose()
+            Next
             ' Removes every child control of the button, not just the help label.
             If ctrl.Controls.Count > 0 Then ctrl.Controls.Clear()
         Next
