@@ -423,6 +423,8 @@ Partial Public Class MntoTPV
         ' Liberar objeto Graphics que ya no se usa (se obtiene desde la imagen Bitmap)
         grAux.Dispose()
         grAux = Nothing
+        img.Dispose()
+        mstr.Dispose()
         Return bmpAux
     End Function
 
