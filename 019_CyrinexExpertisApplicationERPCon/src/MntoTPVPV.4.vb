@@ -404,6 +404,8 @@ Partial Public Class MntoTPVPV
         'Libero la memoria del objeto Graphics
         MyGraphics.Dispose()
         MyGraphics = Nothing
+        MyBigImage.Dispose()
+        MyMemoryStream.Dispose()
 
         'Devolvemos la imagen
         Return MySmallImage
