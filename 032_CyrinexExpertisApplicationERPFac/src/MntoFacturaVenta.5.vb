@@ -190,7 +190,7 @@ Partial Public Class MntoFacturaVenta
                 'Muestro la pantalla de Oferta comercial asociada a la venta
                 Me.sctOfertaComercial.Open()
 
-            Case g.Columns("SeguimientoTarifa").Position
+            Case g.Columns("SeguimientoTarifa").Index
                 Me.CargarSeguimientoTarifa(g.Value(e.Column.Index) & String.Empty, g.Columns(e.Column.Index).Caption)
 
         End Select
