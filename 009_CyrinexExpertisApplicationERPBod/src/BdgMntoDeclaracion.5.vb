@@ -124,7 +124,7 @@ Partial Public Class BdgMntoDeclaracion
   End Sub
 
   Protected Overridable Sub AccionAbrirArticulo55X()
-    AccionAbrirArticulo(CType(Me.GridModelo55X.GetValue("IDArticulo"), String))
+    AccionAbrirArticulo(CType(Me.GridModelo55X.GetValue("IDArticulo") & String.Empty, String))
   End Sub
 
   Protected Overridable Sub AccionAbrirDAA55X()
@@ -262,7 +262,7 @@ Partial Public Class BdgMntoDeclaracion
   End Sub
 
   Protected Overridable Sub AccionAbrirArticulo548()
-    AccionAbrirArticulo(CType(Me.GridModelo548.GetValue("IDArticulo"), String))
+    AccionAbrirArticulo(CType(Me.GridModelo548.GetValue("IDArticulo") & String.Empty, String))
   End Sub
 
   Protected Overridable Sub AccionAbrirDAA548()
