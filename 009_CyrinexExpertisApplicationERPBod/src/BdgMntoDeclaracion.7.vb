@@ -85,9 +85,10 @@ Partial Public Class BdgMntoDeclaracion
                 oFormulario.ShowDialog()
                 ' The cell is written only when the text differs. Closing the dialog without a
                 ' change leaves the row untouched, so it is not marked modified.
-                If (Me.GridModeloRegProcesoPractica.GetValue("TextoLinea") & String.Empty <> oFormulario.Texto) Then
+                If Not String.Equals(Me.GridModeloRegProcesoPractica.GetValue("TextoLinea") & String.Empty, oFormulario.Texto, System.StringComparison.Ordinal) Then
                     Me.GridModeloRegProcesoPractica.SetValue("TextoLinea", oFormulario.Texto)
                 End If
+                oFormulario.Dispose()
         End Select
     End Sub
 
@@ -161,7 +162,7 @@ Partial Public Class BdgMntoDeclaracion
     End Sub
 
     Protected Overridable Sub AccionAbrirArticuloRegMvtoProducto()
-        Me.AccionAbrirArticulo(CStr(Me.GridModeloRegMvtoProducto.GetValue("IDArticulo")))
+        Me.AccionAbrirArticulo(CStr(Me.GridModeloRegMvtoProducto.GetValue("IDArticulo") & String.Empty))
     End Sub
 
     Protected Overridable Sub AccionAbrirDAARegMvtoProducto()
@@ -220,9 +221,10 @@ Partial Public Class BdgMntoDeclaracion
                 oFormulario.Texto = CStr(Me.GridModeloRegMvtoProducto.GetValue("TextoLinea") & String.Empty)
                 oFormulario.SoloLectura = IIf(Not (Not Me.CurrentRow Is Nothing AndAlso CBool(Cyrinex.Expertis.Engine.Nz(Me.CurrentRow("SoloLectura"), False))), False, True)
                 oFormulario.ShowDialog()
-                If (Me.GridModeloRegMvtoProducto.GetValue("TextoLinea") & String.Empty <> oFormulario.Texto) Then
+                If Not String.Equals(Me.GridModeloRegMvtoProducto.GetValue("TextoLinea") & String.Empty, oFormulario.Texto, System.StringComparison.Ordinal) Then
                     Me.GridModeloRegMvtoProducto.SetValue("TextoLinea", oFormulario.Texto)
                 End If
+                oFormulario.Dispose()
         End Select
     End Sub
 
