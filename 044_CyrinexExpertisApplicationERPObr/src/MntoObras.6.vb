@@ -246,9 +246,9 @@ Partial Public Class MntoObras
       ' The view depends on the multilevel parameter read in LoadERPData, so that parameter must
       ' be loaded before this runs.
       If mblnAplicarMultinivel Then
-        .ViewName = "vFrmObraTrabajos"
-      Else
         .ViewName = "vFrmObraTrabajosMultinivel"
+      Else
+        .ViewName = "vFrmObraTrabajos"
       End If
       GridTrabajos.ViewName = .ViewName
       ' UpdateOrder is set only on the job provider. None of the other detail providers below
