@@ -138,7 +138,10 @@ Partial Public Class MntoObras
                 chkControlEstruct = rbtNivelControl.Checked Or rbtMultinivelControl.Checked
                 'Pestaña TrabajosObra e Hitos
                 'Por Nivel de Estructura
-                Me.rbtPorNivelTrabajos.Checked = chkControlEstruct
+                Me.rbtPorNivelTrabajos.Checked = rbtNivelControl.Checked
+                Me.rbtPorTrabajosObra.Checked = Not chkControlEstruct
+                'Por Multinivel de Estructura
+                Me.rbtPorMultinivelTrabajos.Checked = rbtMultinivelControl.Checked
                 Me.rbtPorTrabajosObra.Checked = Not chkControlEstruct
                 'Pestaña previstos
                 'Por Nivel de Estructura
@@ -551,9 +554,10 @@ Partial Public Class MntoObras
                             fText.ShowDialog()
                             ' The text is written back only when it changed, so opening and
                             ' closing the editor leaves the row unmodified.
-                            If g.Value("Texto") & "" <> fText.Texto Then
+                            If Not String.Equals(g.Value("Texto") & "", fText.Texto, System.StringComparison.Ordinal) Then
                                 DirectCast(Me.GridTrabajos, Janus.Windows.GridEX.GridEX).SetValue("Texto", fText.Texto)
                             End If
+                            fText.Dispose()
                         Case "Analitica"
                             AccionVerAnaliticaTrabajo()
 
