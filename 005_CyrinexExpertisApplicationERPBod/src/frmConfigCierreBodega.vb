@@ -25,8 +25,9 @@ Public Class frmConfigCierreBodega
     End Sub
 
     Private Sub frmConfigCierreBodega_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' A failed accept keeps the dialog open until a date is chosen.
+        ' A failed accept keeps the dialog open; the flag is then cleared so later closes proceed.
         e.Cancel = mblnCancel
+        mblnCancel = False
     End Sub
 
 End Class
