@@ -101,8 +101,10 @@ Partial Public Class frmAsientoPredefinido
 
     Private Sub frmCambioDia_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Both buttons set a DialogResult, so a click closes the dialog on its own; this cancel
-        ' keeps it open while the last Aceptar check failed.
+        ' keeps it open after an Aceptar whose check failed; the flag is then cleared so later
+        ' closes proceed.
         e.Cancel = mblnCancel
+        mblnCancel = False
     End Sub
 End Class
 End Namespace
