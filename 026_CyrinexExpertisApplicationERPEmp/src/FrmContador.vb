@@ -48,7 +48,6 @@ Public Class frmContador
     Private Sub cmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAceptar.Click
         mblnCancel = False
         If [Global].Length(AdvIDContador.Text) = 0 Then
-            mblnCancel = True
             ExpertisApp.GenerateMessage("El contador es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             IDContador = AdvIDContador.Text
@@ -65,8 +64,7 @@ Public Class frmContador
     End Sub
 
     ''' <summary>
-    ''' Once Aceptar has failed with an empty counter, mblnCancel stays True, so every later close
-    ''' attempt is blocked until a valid Aceptar or Cancelar resets it.
+    ''' A failed Aceptar starts no close and sets no veto, so the dialog can still be closed.
     ''' </summary>
     Private Sub frmContador_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         e.Cancel = mblnCancel
