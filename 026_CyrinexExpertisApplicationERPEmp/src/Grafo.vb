@@ -38,6 +38,7 @@ Public Class Grafo
             mImageFile = Value
             ' A missing file leaves the previous image in place.
             If File.Exists(Value) Then
+                If Not mImage Is Nothing Then mImage.Dispose()
                 mImage = New Bitmap(mImageFile)
             End If
         End Set
@@ -63,6 +64,7 @@ Public Class Grafo
                 Dim image As Bitmap
                 image = New Bitmap(mImageFile)
                 image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                image.Dispose()
                 photo = ms.ToArray
             Else
 
