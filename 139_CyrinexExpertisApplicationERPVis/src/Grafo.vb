@@ -38,6 +38,7 @@ Public Class Grafo
             ' The path is stored even when the file does not exist, and in that case the
             ' current image stays unchanged.
             If System.IO.File.Exists(Value) Then
+                If Not mImage Is Nothing Then mImage.Dispose()
                 mImage = New System.Drawing.Bitmap(mImageFile)
             End If
         End Set
@@ -61,6 +62,7 @@ Public Class Grafo
             Dim ms As New System.IO.MemoryStream
             Dim bmp As New Bitmap(mImageFile)
             bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+            bmp.Dispose()
             Return ms.ToArray
         End Get
         Set(ByVal Value As Byte())
