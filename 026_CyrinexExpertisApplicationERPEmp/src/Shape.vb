@@ -118,8 +118,11 @@ Public Class Shape
         ' The border is drawn before the fill, so the fill covers the inner half of the border
         ' line.
         grf.DrawPath(pn, GraphicsPath)
+        If Not BorderColor.IsEmpty Then pn.Dispose()
         If Not BackColor.Equals(Color.Empty) Then
-            grf.FillPath(New SolidBrush(BackColor), GraphicsPath)
+            Using bb As New SolidBrush(BackColor)
+                grf.FillPath(bb, GraphicsPath)
+            End Using
         End If
         If Locked Then
         End If
@@ -144,6 +147,8 @@ Public Class Shape
             sValue &= vbCrLf & VarText
         End If
         grf.DrawString(sValue, sttngs.DefaultFont, SBrush, rect, sf)
+        If Not ForeColor.IsEmpty Then SBrush.Dispose()
+        sf.Dispose()
     End Sub
 #End Region
 
