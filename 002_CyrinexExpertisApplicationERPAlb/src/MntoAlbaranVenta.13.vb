@@ -267,10 +267,11 @@ Partial Public Class MntoAlbaranVenta
         If f.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' The text is written back only when it changed, so closing the dialog unchanged
             ' leaves the control as it was.
-            If (TxtTextoAlbaran.Text + String.Empty) <> f.Texto Then
+            If Not String.Equals(TxtTextoAlbaran.Text + String.Empty, f.Texto, System.StringComparison.Ordinal) Then
                 TxtTextoAlbaran.Text = f.Texto
             End If
         End If
+        f.Dispose()
 
 
     End Sub
