@@ -147,9 +147,10 @@ Partial Public Class MntoAlquiler
                                 frmTexto.SoloLectura = swSoloLectura
                                 frmTexto.ShowDialog()
 
-                                If .Value("Texto") & String.Empty <> frmTexto.Texto Then
+                                If Not String.Equals(.Value("Texto") & String.Empty, frmTexto.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue("Texto", frmTexto.Texto)
                                 End If
+                                frmTexto.Dispose()
                             Case "Vencimiento"
 
                                 If Not swSoloLectura Then
