@@ -66,7 +66,7 @@ Partial Public Class MntoAlquiler
                             ' The text is written back only when it differs, so closing the dialog
                             ' without changes leaves the cell untouched. Concatenating
                             ' String.Empty makes a null cell compare as empty text.
-                            If .Value(miColumna.Key) & String.Empty <> Frm.Texto & String.Empty Then _
+                            If Not String.Equals(.Value(miColumna.Key) & String.Empty, Frm.Texto & String.Empty, System.StringComparison.Ordinal) Then _
                                 .SetValue(miColumna.Key, Frm.Texto)
                             Frm.Dispose()
                         ElseIf strN = "AltaActividad" Then
@@ -98,7 +98,7 @@ Partial Public Class MntoAlquiler
                             Frm.SoloLectura = blnSoloLectura
                             Frm.Texto = .Value("Texto") & String.Empty
                             Frm.ShowDialog()
-                            If .Value("Texto") & String.Empty <> Frm.Texto & String.Empty Then _
+                            If Not String.Equals(.Value("Texto") & String.Empty, Frm.Texto & String.Empty, System.StringComparison.Ordinal) Then _
                                 .SetValue("Texto", Frm.Texto)
                             Frm.Dispose()
                         End If
