@@ -499,7 +499,8 @@ Partial Public Class MntoAlquiler
                 frm.Texto = .Value("Texto") & String.Empty
                 frm.SoloLectura = Me.ContratoCerrado()
                 frm.ShowDialog()
-                If .Value("Texto") & String.Empty <> frm.Texto & String.Empty Then .SetValue("Texto", frm.Texto)
+                If Not String.Equals(.Value("Texto") & String.Empty, frm.Texto & String.Empty, System.StringComparison.Ordinal) Then .SetValue("Texto", frm.Texto)
+                frm.Dispose()
             End If
         End With
     End Sub
@@ -678,10 +679,11 @@ Partial Public Class MntoAlquiler
         frm.Texto = drTrabajos("TextoContacto") & String.Empty
         frm.SoloLectura = Me.ContratoCerrado()
         frm.ShowDialog()
-        If drTrabajos("TextoContacto") & String.Empty <> frm.Texto & String.Empty Then
+        If Not String.Equals(drTrabajos("TextoContacto") & String.Empty, frm.Texto & String.Empty, System.StringComparison.Ordinal) Then
             drTrabajos("TextoContacto") = frm.Texto
             Me.txtTextoContacto.Text = frm.Texto
         End If
+        frm.Dispose()
     End Sub
 
     ''' <summary>
