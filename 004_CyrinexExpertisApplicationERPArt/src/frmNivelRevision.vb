@@ -71,9 +71,10 @@ Public Class frmNivelRevision
 
                            ' The cell is written only when the text changed, so opening the note
                            ' alone does not mark the row modified or trigger a save on close.
-                           If (.Value("Texto") & String.Empty) <> objFormTexto.Texto Then
+                           If Not String.Equals(.Value("Texto") & String.Empty, objFormTexto.Texto, System.StringComparison.Ordinal) Then
                                .SetValue(.Columns("Texto").Index, objFormTexto.Texto)
                            End If
+                           objFormTexto.Dispose()
                    End Select
                End With
            Catch ex As Exception
