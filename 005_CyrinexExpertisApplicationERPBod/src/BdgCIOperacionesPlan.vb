@@ -593,9 +593,10 @@ Public Class BdgCIOperacionesPlan
                         ' The value is written back only on OK and when the text actually changed,
                         ' so an unchanged row is not marked as modified. Appending String.Empty
                         ' turns a null cell into an empty string before comparing.
-                        If oFormulario.ShowDialog = System.Windows.Forms.DialogResult.OK AndAlso Grid.GetValue("Texto") & String.Empty <> oFormulario.Texto & String.Empty Then
+                        If oFormulario.ShowDialog = System.Windows.Forms.DialogResult.OK AndAlso Not String.Equals(Grid.GetValue("Texto") & String.Empty, oFormulario.Texto & String.Empty, System.StringComparison.Ordinal) Then
                             Grid.SetValue("Texto", oFormulario.Texto & String.Empty)
                         End If
+                        oFormulario.Dispose()
 
                     Case "Error"
                         ' Empty error cells open nothing. A filled one is shown read-only.
