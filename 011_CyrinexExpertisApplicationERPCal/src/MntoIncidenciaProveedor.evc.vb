@@ -37,7 +37,7 @@ Partial Public Class MntoIncidenciaProveedor
         frm.SoloLectura = False
         frm.Texto = GridAccion.GetValue("Texto") & String.Empty
         If frm.ShowDialog() = DialogResult.OK Then
-            If GridAccion.GetValue("Texto") & String.Empty <> frm.Texto Then GridAccion.SetValue("Texto", frm.Texto)
+            If Not String.Equals(GridAccion.GetValue("Texto") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then GridAccion.SetValue("Texto", frm.Texto)
         End If
         frm.Dispose()
     End Sub

@@ -188,4 +188,25 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An action's text changed in the text editor only in its letter case goes back to the action.
+    ''' </summary>
+    <Test()> Public Sub UnTextoDeAccionCambiadoSoloEnMayusculasVuelveALaAccion()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MCINCEXT"), SimpleMnto)
+        form.NavigateToPrimaryKey(New Object() {"INC000900"})
+        Application.DoEvents()
+        Dim grid As Grid = Pantallas.Control(Of Grid)(form, "GridAccion")
+        grid.MoveToNewRecord()
+        grid.SetValue("IDTipoAccion", "CORR")
+        grid.SetValue("DescAccion", "Cambiar de embalaje")
+        grid.SetValue("Texto", "embalaje con separadores")
+        Ayudas.Responder(Sub() Invocar(form, "TextoDeAccion"), Function(t As String) DialogResult.OK,
+                         Sub(f As Form)
+                             f.GetType().GetProperty("Texto").SetValue(f, "Embalaje con separadores", Nothing)
+                             f.DialogResult = DialogResult.OK
+                             f.Close()
+                         End Sub)
+        Assert.AreEqual("Embalaje con separadores", grid.GetValue("Texto"))
+    End Sub
+
 End Class
