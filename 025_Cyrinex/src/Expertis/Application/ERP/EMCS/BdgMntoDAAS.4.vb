@@ -179,10 +179,11 @@ Partial Public Class BdgMntoDAAS
         If frmTexto.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' Appending String.Empty makes Nothing and "" compare equal, so the text is assigned
             ' only on a real change.
-            If txtDescModoTransporte.Text & String.Empty <> frmTexto.Texto & String.Empty Then
+            If Not String.Equals(txtDescModoTransporte.Text & String.Empty, frmTexto.Texto & String.Empty, System.StringComparison.Ordinal) Then
                 txtDescModoTransporte.Text = frmTexto.Texto
             End If
         End If
+        frmTexto.Dispose()
 
     End Sub
 
