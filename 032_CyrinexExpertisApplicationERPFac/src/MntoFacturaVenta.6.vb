@@ -299,10 +299,11 @@ Partial Public Class MntoFacturaVenta
             If frmTexto.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The cell is written only when the text changed, so confirming unchanged text
                 ' leaves the row unmodified.
-                If (.GetValue("Texto") & String.Empty) <> frmTexto.Texto Then
+                If Not String.Equals(.GetValue("Texto") & String.Empty, frmTexto.Texto, System.StringComparison.Ordinal) Then
                     .SetValue("Texto", frmTexto.Texto)
                 End If
             End If
+            frmTexto.Dispose()
         End With
     End Sub
 
