@@ -102,10 +102,11 @@ Partial Public Class MntoFacturaVenta
         If f.ShowDialog() = DialogResult.OK Then
             ' The text is assigned only when it differs, so closing with OK and no edit changes
             ' nothing.
-            If (fwiTextoFactura.Text & String.Empty) <> f.Texto Then
+            If Not String.Equals(fwiTextoFactura.Text & String.Empty, f.Texto, System.StringComparison.Ordinal) Then
                 fwiTextoFactura.Text = f.Texto
             End If
         End If
+        f.Dispose()
     End Sub
 
     Private Sub chkFechaDeclManual_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFechaDeclManual.CheckedChanged
