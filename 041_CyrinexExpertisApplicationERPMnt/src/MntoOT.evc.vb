@@ -92,7 +92,7 @@ Partial Public Class MntoOT
                 frm.SoloLectura = Nz(CurrentRow("Cierre"), False) OrElse (grid.Columns("Facturado") IsNot Nothing AndAlso Nz(grid.GetValue("Facturado"), False))
                 frm.Texto = grid.GetValue("Texto") & String.Empty
                 If frm.ShowDialog() = DialogResult.OK AndAlso Not frm.SoloLectura Then
-                    If grid.GetValue("Texto") & String.Empty <> frm.Texto Then grid.SetValue("Texto", frm.Texto)
+                    If Not String.Equals(grid.GetValue("Texto") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then grid.SetValue("Texto", frm.Texto)
                 End If
                 frm.Dispose()
             Case "Desglose"
