@@ -496,10 +496,11 @@ Public Class MntoPartesTrabajo
 
                                 ' Writes back only when the text changed, so closing with OK and
                                 ' no change leaves the row untouched.
-                                If Grd.GetValue("Texto") & String.Empty <> objTextoNuevo Then
+                                If Not String.Equals(Grd.GetValue("Texto") & String.Empty, objTextoNuevo, System.StringComparison.Ordinal) Then
                                     Grd.SetValue("Texto", objTextoNuevo)
                                 End If
                             End If
+                            FrmReadOnly.Dispose()
                         Case "Desglose"
 
                             Desglose()
