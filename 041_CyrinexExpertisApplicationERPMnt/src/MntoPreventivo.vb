@@ -176,10 +176,11 @@ Public Class MntoPreventivo : Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
                             frm.Texto = .Value("Texto") & String.Empty
                             ' Pasarle el Texto Actual
                             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                If .Value("Texto") & String.Empty <> frm.Texto Then
+                                If Not String.Equals(.Value("Texto") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue("Texto", frm.Texto)
                                 End If
                             End If
+                            frm.Dispose()
                     End Select
                 End If
             End If
@@ -196,10 +197,11 @@ Public Class MntoPreventivo : Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
                     frm.Texto = .Value("DescTrabajo") & String.Empty
                     ' Pasarle el Texto Actual
                     If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        If .Value("DescTrabajo") & String.Empty <> frm.Texto Then
+                        If Not String.Equals(.Value("DescTrabajo") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
                             .SetValue("DescTrabajo", frm.Texto)
                         End If
                     End If
+                    frm.Dispose()
             End Select
         End With
     End Sub
