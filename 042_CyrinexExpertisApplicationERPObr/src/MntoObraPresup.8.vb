@@ -53,9 +53,10 @@ Partial Public Class MntoObraPresup
                                 f.ShowDialog()
                                 ' The value is written back only when the text changed, so closing
                                 ' the dialog unchanged leaves the cell untouched.
-                                If GridTrabajos.Value("Texto") & String.Empty <> f.Texto Then
+                                If Not String.Equals(GridTrabajos.Value("Texto") & String.Empty, f.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue("Texto", f.Texto)
                                 End If
+                                f.Dispose()
                         End Select
 
                     End If
