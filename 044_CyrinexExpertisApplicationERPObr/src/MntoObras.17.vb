@@ -249,10 +249,11 @@ Partial Public Class MntoObras
                     frm.Texto = .Value(e.Column.Key) & String.Empty
                     If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                         ' The cell is written only when the text really changed.
-                        If Me.GridVencimientos.GetValue("DescVencimiento") & String.Empty <> frm.Texto Then
+                        If Not String.Equals(Me.GridVencimientos.GetValue("DescVencimiento") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
                             Me.GridVencimientos.SetValue("DescVencimiento", frm.Texto)
                         End If
                     End If
+                    frm.Dispose()
             End Select
         End With
     End Sub
