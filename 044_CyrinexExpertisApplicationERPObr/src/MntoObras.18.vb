@@ -258,7 +258,8 @@ Partial Public Class MntoObras
                                     ' The value is written back only when it changed, so opening
                                     ' and closing the dialog does not mark the row as edited.
                                     ' Appending String.Empty treats a null text as empty.
-                                    If .Value("Texto") & String.Empty <> oFormularioTexto.Texto Then .SetValue("Texto", oFormularioTexto.Texto)
+                                    If Not String.Equals(.Value("Texto") & String.Empty, oFormularioTexto.Texto, System.StringComparison.Ordinal) Then .SetValue("Texto", oFormularioTexto.Texto)
+                                    oFormularioTexto.Dispose()
                             End Select
                         End If
                 End Select
