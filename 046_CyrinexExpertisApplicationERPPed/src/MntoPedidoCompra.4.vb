@@ -152,7 +152,7 @@ Partial Public Class MntoPedidoCompra
         frmObservaciones.Dispose()
         ' Null and empty compare equal here, so the cell is written only on a real change. Just
         ' viewing a note leaves the row untouched.
-        If Me.jngLineaPedido.Value("Texto") & String.Empty <> Texto & String.Empty Then
+        If Not String.Equals(Me.jngLineaPedido.Value("Texto") & String.Empty, Texto & String.Empty, System.StringComparison.Ordinal) Then
             Me.jngLineaPedido.SetValue("Texto", Texto)
         End If
     End Sub
