@@ -325,10 +325,11 @@ Partial Public Class MntoPedidoCompra
         frm.Texto = fwiTextoPedido.Text & String.Empty
         If frm.ShowDialog() = DialogResult.OK Then
             ' The text box is left untouched when the dialog returns the same text.
-            If fwiTextoPedido.Text & String.Empty <> frm.Texto Then
+            If Not String.Equals(fwiTextoPedido.Text & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
                 fwiTextoPedido.Text = frm.Texto
             End If
         End If
+        frm.Dispose()
 
     End Sub
 
