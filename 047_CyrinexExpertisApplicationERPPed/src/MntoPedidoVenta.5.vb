@@ -47,9 +47,10 @@ Partial Public Class MntoPedidoVenta : Inherits SimpleMnto
                                 frmTexto.CrearObservaciones = True
                                 frmTexto.ShowDialog()
                                 ' The text is written back only when the editor changed it.
-                                If .Value("Texto") & String.Empty <> frmTexto.Texto Then
+                                If Not String.Equals(.Value("Texto") & String.Empty, frmTexto.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue(.Columns("Texto").Index, frmTexto.Texto)
                                 End If
+                                frmTexto.Dispose()
                             Case "BotonCaracteristica"
                                 'OT 9-11090
                                 Me.BuscarArticuloCaracteristica()
