@@ -212,10 +212,11 @@ Partial Public Class MntoPedidoVenta
 
         If frmTexto.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Text is assigned only when the edited text actually differs.
-            If txtTextoPedido.Text & String.Empty <> frmTexto.Texto Then
+            If Not String.Equals(txtTextoPedido.Text & String.Empty, frmTexto.Texto, System.StringComparison.Ordinal) Then
                 txtTextoPedido.Text = frmTexto.Texto
             End If
         End If
+        frmTexto.Dispose()
     End Sub
 
     Protected Overridable Sub TextoComercial_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTextoComercial.DoubleClick
@@ -225,10 +226,11 @@ Partial Public Class MntoPedidoVenta
         frmTexto.CrearObservaciones = True
 
         If frmTexto.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            If txtTextoComercial.Text & String.Empty <> frmTexto.Texto Then
+            If Not String.Equals(txtTextoComercial.Text & String.Empty, frmTexto.Texto, System.StringComparison.Ordinal) Then
                 txtTextoComercial.Text = frmTexto.Texto
             End If
         End If
+        frmTexto.Dispose()
     End Sub
 
     Protected Overridable Sub SeguimientoCompraVenta()
