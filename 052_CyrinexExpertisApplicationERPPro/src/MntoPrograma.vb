@@ -561,9 +561,10 @@ Public Class MntoPrograma
                                 dlgFormularioTexto.ShowDialog()
                                 ' The cell is written only if the text changed, so opening and
                                 ' closing the dialog leaves the row untouched.
-                                If Nz(.GetValue("Texto"), String.Empty) <> dlgFormularioTexto.Texto Then
+                                If Not String.Equals(Nz(.GetValue("Texto"), String.Empty), dlgFormularioTexto.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue(.Columns("Texto").Index, dlgFormularioTexto.Texto)
                                 End If
+                                dlgFormularioTexto.Dispose()
                             Case "BotonCaracteristica"
                                 Me.BuscarArticuloCaracteristica()
                         End Select
