@@ -408,9 +408,10 @@ Public Class CIGestionDeSolicitud
 
                                 ' The cell is written back only when the text changed, so closing
                                 ' the dialog untouched leaves the row unmodified.
-                                If Grid.Value("Observaciones") & String.Empty <> oFT.Texto Then
+                                If Not String.Equals(Grid.Value("Observaciones") & String.Empty, oFT.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue("Observaciones", oFT.Texto)
                                 End If
+                                oFT.Dispose()
                             Case "BotonEspecificacion"
                                 Dim oESI As frmEspArticulo
                                 oESI = New frmEspArticulo()
