@@ -310,9 +310,10 @@ Public Class MntoSolicitudCompra
 
                                 ' The cell is written only when the text changed, so closing
                                 ' the dialog unchanged leaves the row untouched.
-                                If (CStr(.Value("Observaciones") & String.Empty)) <> objFormObs.Texto Then
+                                If Not String.Equals(CStr(.Value("Observaciones") & String.Empty), objFormObs.Texto, System.StringComparison.Ordinal) Then
                                     .SetValue("Observaciones", objFormObs.Texto)
                                 End If
+                                objFormObs.Dispose()
                             End If
                     End Select
                 End If
