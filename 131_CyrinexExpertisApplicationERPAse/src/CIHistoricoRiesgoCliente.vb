@@ -135,10 +135,11 @@ Public Class CIHistoricoRiesgoCliente
                   If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' The value is written back only when it changed, so an unchanged text never
                     ' calls SetValue.
-                    If (Me.Grid.GetValue("Observaciones") & String.Empty) <> frm.Texto Then
+                    If Not String.Equals(Me.Grid.GetValue("Observaciones") & String.Empty, frm.Texto, System.StringComparison.Ordinal) Then
                       Me.Grid.SetValue("Observaciones", frm.Texto)
                     End If
                   End If
+                  frm.Dispose()
                 End If
             End Select
         End Select
