@@ -112,9 +112,10 @@ Public Class MntoContrato
 
                             ' Appending String.Empty turns a null text into an empty string, so a
                             ' null cell and an empty dialog result count as unchanged.
-                            If .Value("Texto") & String.Empty <> form.Texto Then
+                            If Not String.Equals(.Value("Texto") & String.Empty, form.Texto, System.StringComparison.Ordinal) Then
                                 .SetValue("Texto", form.Texto)
                             End If
+                            form.Dispose()
 
                     End Select
                 End If
