@@ -23,12 +23,14 @@ Public Class ClsConsultaGrafico
     If Length(StrSentencia) > 0 Then frm.Texto = StrSentencia
 
     If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-      ' Option Compare Text makes this comparison ignore case, so a case-only edit is discarded.
-      If Nz(StrSentencia, String.Empty) <> Nz(frm.Texto, String.Empty) Then
+      ' This comparison is ordinal, so a change of letter case counts as a change.
+      If Not String.Equals(Nz(StrSentencia, String.Empty), Nz(frm.Texto, String.Empty), System.StringComparison.Ordinal) Then
         StrSentencia = frm.Texto
+        frm.Dispose()
         Return True
       End If
     End If
+    frm.Dispose()
   End Function
 
 End Class
