@@ -126,7 +126,7 @@ Partial Public Class MntoProgramaCompra
             ' The value is written back only when the edited text differs. Appending
             ' String.Empty turns a null cell into "", so an empty memo left empty counts as
             ' unchanged.
-            If .Value("Texto") & String.Empty <> strObservaciones Then
+            If Not String.Equals(.Value("Texto") & String.Empty, strObservaciones, System.StringComparison.Ordinal) Then
                 .SetValue("Texto", strObservaciones)
             End If
         End With
