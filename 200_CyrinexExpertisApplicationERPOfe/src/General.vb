@@ -12,9 +12,10 @@ Public Module General
         f.Texto = Nz(grx.GetValue(columnKey), Nothing)
         f.SoloLectura = [ReadOnly]
         f.ShowDialog()
-        If grx.GetValue(columnKey) <> f.Texto Then
+        If Not String.Equals(grx.GetValue(columnKey) & String.Empty, f.Texto, System.StringComparison.Ordinal) Then
             grx.SetValue(columnKey, f.Texto)
         End If
+        f.Dispose()
     End Sub
 
 End Module
