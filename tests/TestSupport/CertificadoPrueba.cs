@@ -8,6 +8,7 @@ using Org.BouncyCastle.Asn1.X509;
 using Org.BouncyCastle.Crypto;
 using Org.BouncyCastle.Crypto.Generators;
 using Org.BouncyCastle.Crypto.Operators;
+using Org.BouncyCastle.Crypto.Parameters;
 using Org.BouncyCastle.Math;
 using Org.BouncyCastle.Pkcs;
 using Org.BouncyCastle.Security;
@@ -24,7 +25,12 @@ namespace Expertis.TestSupport
             var rnd = new SecureRandom();
             var kpg = new RsaKeyPairGenerator();
             kpg.Init(new KeyGenerationParameters(rnd, 2048));
-            AsymmetricCipherKeyPair par = kpg.GenerateKeyPair();
+            AsymmetricCipherKeyPair par;
+            // Mono keeps no key one of whose parts, written as a signed integer, is shorter than the
+            // modulus (the exponent) or than its half (the rest): about one key in thirty. The
+            // certificate then comes back from its file or the key store without its key.
+            do par = kpg.GenerateKeyPair();
+            while (Corta((RsaPrivateCrtKeyParameters)par.Private));
             var dn = new X509Name("CN=" + nombre + ", SERIALNUMBER=" + nif + ", C=ES");
             var g = new X509V3CertificateGenerator();
             g.SetSerialNumber(BigInteger.ProbablePrime(64, rnd));
@@ -45,6 +51,13 @@ namespace Expertis.TestSupport
                 almacen.Save(ms, clave.ToCharArray(), rnd);
                 return new X509Certificate2(ms.ToArray(), clave, X509KeyStorageFlags.Exportable | X509KeyStorageFlags.PersistKeySet);
             }
+        }
+
+        static bool Corta(RsaPrivateCrtKeyParameters k)
+        {
+            int n = k.Modulus.ToByteArrayUnsigned().Length;
+            return k.Exponent.ToByteArray().Length < n
+                || Array.Exists(new[] { k.P, k.Q, k.DP, k.DQ, k.QInv }, x => x.ToByteArray().Length < n / 2);
         }
 
         /// <summary>
