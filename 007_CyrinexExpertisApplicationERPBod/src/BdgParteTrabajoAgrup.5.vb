@@ -56,7 +56,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     val620 = CargarVariables("620", dt)
                     If Length(val420) > 0 AndAlso Length(val520) > 0 Then
                         If val520 <> 0 Then
-                            For Each dr As DataRow In dt.Select("IdVariable = \'TC\' AND (" & dt.DefaultView.RowFilter & ")")
+                            For Each dr As DataRow In dt.Select("IdVariable = 'TC' AND (" & dt.DefaultView.RowFilter & ")")
                                 Dim oVar As New BdgVariable
                                 Dim dtVar As DataTable = oVar.SelOnPrimaryKey("TC")
                                 If Not dtVar Is Nothing AndAlso dtVar.Rows.Count > 0 Then
@@ -65,7 +65,7 @@ Partial Public Class BdgParteTrabajoAgrup
                                 End If
                             Next
                         Else
-                            For Each dr As DataRow In dt.Select("IdVariable = \'TC\' AND (" & dt.DefaultView.RowFilter & ")")
+                            For Each dr As DataRow In dt.Select("IdVariable = 'TC' AND (" & dt.DefaultView.RowFilter & ")")
                                 dr("ValorNumerico") = 0
                                 dr("Valor") = dr("ValorNumerico")
                             Next
@@ -73,7 +73,7 @@ Partial Public Class BdgParteTrabajoAgrup
                         If Length(val620) > 0 Then
 
 
-                            For Each dr As DataRow In dt.Select("IdVariable = \'IC\' AND (" & dt.DefaultView.RowFilter & ")")
+                            For Each dr As DataRow In dt.Select("IdVariable = 'IC' AND (" & dt.DefaultView.RowFilter & ")")
                                 Dim oVar As New BdgVariable
                                 Dim dtVar As DataTable = oVar.SelOnPrimaryKey("IC")
                                 dr("ValorNumerico") = xRound((CDbl(val420) + CDbl(val520) + CDbl(val620)), dtVar.Rows(0)("NDecimales"))
@@ -81,18 +81,18 @@ Partial Public Class BdgParteTrabajoAgrup
                             Next
 
                         Else
-                            For Each dr As DataRow In dt.Select("IdVariable = \'IC\' AND (" & dt.DefaultView.RowFilter & ")")
+                            For Each dr As DataRow In dt.Select("IdVariable = 'IC' AND (" & dt.DefaultView.RowFilter & ")")
                                 dr("ValorNumerico") = 0
                                 dr("Valor") = dr("ValorNumerico")
                             Next
                         End If
                     Else
                         ' Without both 420 and 520, IC is cleared to null while TC is set to 0.
-                        For Each dr As DataRow In dt.Select("IdVariable = \'IC\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'IC' AND (" & dt.DefaultView.RowFilter & ")")
                             dr("ValorNumerico") = DBNull.Value
                             dr("Valor") = dr("ValorNumerico")
                         Next
-                        For Each dr As DataRow In dt.Select("IdVariable = \'TC\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'TC' AND (" & dt.DefaultView.RowFilter & ")")
                             dr("ValorNumerico") = 0
                             dr("Valor") = dr("ValorNumerico")
                         Next
@@ -102,7 +102,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     Dim val As String = CargarVariables("DEM", dt)
                     If Length(val) > 0 Then
 
-                        For Each dr As DataRow In dt.Select("IdVariable = \'MVM\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'MVM' AND (" & dt.DefaultView.RowFilter & ")")
                             Dim oVar As New BdgVariable
                             Dim dtVar As DataTable = oVar.SelOnPrimaryKey("MVM")
                             If Not dtVar Is Nothing AndAlso dtVar.Rows.Count > 0 Then
@@ -116,7 +116,7 @@ Partial Public Class BdgParteTrabajoAgrup
                         ' DEM change, including when DEM is emptied.
                         Formulas(dt, "MVM")
                     Else
-                        For Each dr As DataRow In dt.Select("IdVariable = \'MVM\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'MVM' AND (" & dt.DefaultView.RowFilter & ")")
                             dr("ValorNumerico") = 0
                             dr("Valor") = dr("ValorNumerico")
                         Next
@@ -127,7 +127,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     valG = CargarVariables("G", dt)
                     If Length(valMVM) > 0 AndAlso Length(valG) > 0 Then
 
-                        For Each dr As DataRow In dt.Select("IdVariable = \'ESTM\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'ESTM' AND (" & dt.DefaultView.RowFilter & ")")
                             Dim oVar As New BdgVariable
                             Dim dtVar As DataTable = oVar.SelOnPrimaryKey("ESTM")
                             If Not dtVar Is Nothing AndAlso dtVar.Rows.Count > 0 Then
@@ -138,7 +138,7 @@ Partial Public Class BdgParteTrabajoAgrup
                         Next
 
                     Else
-                        For Each dr As DataRow In dt.Select("IdVariable = \'ESTM\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'ESTM' AND (" & dt.DefaultView.RowFilter & ")")
                             dr("ValorNumerico") = 0
                             dr("Valor") = dr("ValorNumerico")
                         Next
@@ -153,7 +153,7 @@ Partial Public Class BdgParteTrabajoAgrup
                     valAz = CargarVariables("AZ", dt)
                     If Length(valEstm) > 0 AndAlso Length(valAz) > 0 Then
 
-                        For Each dr As DataRow In dt.Select("IdVariable = \'ENRM\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'ENRM' AND (" & dt.DefaultView.RowFilter & ")")
                             Dim oVar As New BdgVariable
                             Dim dtVar As DataTable = oVar.SelOnPrimaryKey("ENRM")
                             If Not dtVar Is Nothing AndAlso dtVar.Rows.Count > 0 Then
@@ -164,7 +164,7 @@ Partial Public Class BdgParteTrabajoAgrup
                         Next
 
                     Else
-                        For Each dr As DataRow In dt.Select("IdVariable = \'ENRM\' AND (" & dt.DefaultView.RowFilter & ")")
+                        For Each dr As DataRow In dt.Select("IdVariable = 'ENRM' AND (" & dt.DefaultView.RowFilter & ")")
                             dr("ValorNumerico") = 0
                             dr("Valor") = dr("ValorNumerico")
                         Next
