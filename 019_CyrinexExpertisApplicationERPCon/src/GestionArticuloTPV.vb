@@ -467,7 +467,7 @@ Public Class GestionArticuloTPV
                 ' for the same promotion line.
                 If dv(0).Row.Item(CantField) > 0 Then
                     Dim lista_regalos = (From linea As DataRow In dtLineas
-                                         Where linea.Item("Regalo") AndAlso Not linea.IsNull("IDPromocionLinea") AndAlso linea.Item("IDPromocionLinea") = dv(0).Row.Item("IDPromocionLinea")).ToList()
+                                         Where linea.RowState <> DataRowState.Deleted AndAlso linea.Item("Regalo") AndAlso Not linea.IsNull("IDPromocionLinea") AndAlso linea.Item("IDPromocionLinea") = dv(0).Row.Item("IDPromocionLinea")).ToList()
                     If lista_regalos IsNot Nothing AndAlso lista_regalos.Count > 0 Then
                         Dim IDPromocionLineaAnterior As Integer = Nz(dv(0).Row("IDPromocionLinea"), -1)
                         Dim bd As New BusinessData(Cabecera)
@@ -485,7 +485,7 @@ Public Class GestionArticuloTPV
                         ' not deleted.
                         If Cantidad < 0 Then
                             Cantidad = 0
-                            datIntro.Cantidad -= dv(0).Row(CantField)
+                            datIntro.Cantidad += dv(0).Row(CantField)
                         End If
                         LineaDevol = bhLinea.ApplyBusinessRule(CantField, Cantidad, LineaDevol, bd)
 
@@ -586,7 +586,7 @@ Public Class GestionArticuloTPV
                 ' If the same promotion line also has a non-gift row of this article with no
                 ' QMaxPendientePromocion, the method leaves every row unchanged.
                 Dim lista_lineas = (From linea As DataRow In dtLineas
-                                    Where Not linea.Item("Regalo") AndAlso Not linea.IsNull("IDPromocionLinea") AndAlso linea.Item("IDPromocionLinea") = dvRegalo(0).Row.Item("IDPromocionLinea") AndAlso linea.IsNull("QMaxPendientePromocion") AndAlso linea.Item("IDArticulo") = datIntro.CodArticulo).ToList()
+                                    Where linea.RowState <> DataRowState.Deleted AndAlso Not linea.Item("Regalo") AndAlso Not linea.IsNull("IDPromocionLinea") AndAlso linea.Item("IDPromocionLinea") = dvRegalo(0).Row.Item("IDPromocionLinea") AndAlso linea.IsNull("QMaxPendientePromocion") AndAlso linea.Item("IDArticulo") = datIntro.CodArticulo).ToList()
                 If lista_lineas IsNot Nothing AndAlso lista_lineas.Count > 0 Then
                     Exit Sub
                 End If
@@ -608,7 +608,7 @@ Public Class GestionArticuloTPV
                     If Cantidad < 0 Then
                         'quitamos la cantidad pendiente en la linea principla
                         Cantidad = 0
-                        datIntro.Cantidad -= dvRegalo(0).Row(CantField)
+                        datIntro.Cantidad += dvRegalo(0).Row(CantField)
                     Else
                         datIntro.Cantidad = 0
                     End If
@@ -680,7 +680,7 @@ Public Class GestionArticuloTPV
             If Not Nz(dv(0).Row("Regalo"), False) AndAlso _
                 Nz(dv(0).Row("IDPromocionLinea"), 0) <> 0 Then
                 Dim lista_regalos = (From linea As DataRow In dtLineas
-                                     Where linea.Item("Regalo") AndAlso Not linea.IsNull("IDPromocionLinea") AndAlso linea.Item("IDPromocionLinea") = dv(0).Row.Item("IDPromocionLinea")).ToList()
+                                     Where linea.RowState <> DataRowState.Deleted AndAlso linea.Item("Regalo") AndAlso Not linea.IsNull("IDPromocionLinea") AndAlso linea.Item("IDPromocionLinea") = dv(0).Row.Item("IDPromocionLinea")).ToList()
                 If lista_regalos IsNot Nothing AndAlso lista_regalos.Count > 0 Then
                     Exit Sub
                 End If
@@ -763,17 +763,17 @@ Public Class GestionArticuloTPV
                 ' Option Compare Text makes this article comparison ignore case. Lines that
                 ' have a parent line are never counted.
                 lineas_afectadas = (From lin As DataRow In dtLineas _
-                                    Where lin.Field(Of String)("IdArticulo", DataRowVersion.Current) = datIntro.CodArticulo _
+                                    Where lin.RowState <> DataRowState.Deleted _
+                                        AndAlso lin.Field(Of String)("IdArticulo", DataRowVersion.Current) = datIntro.CodArticulo _
                                         AndAlso lin.IsNull("IDLineaAlbaranDevolucion") _
                                         AndAlso lin.IsNull("IDLineaPedido") _
                                         AndAlso lin.IsNull("IDLineaPadre") _
-                                        AndAlso lin.RowState <> DataRowState.Deleted _
                                         Select lin).ToList
             Case EnumEntidadArticulo.PedidoVenta
                 lineas_afectadas = (From lin As DataRow In dtLineas _
-                                    Where lin.Field(Of String)("IdArticulo", DataRowVersion.Current) = datIntro.CodArticulo _
+                                    Where lin.RowState <> DataRowState.Deleted _
+                                        AndAlso lin.Field(Of String)("IdArticulo", DataRowVersion.Current) = datIntro.CodArticulo _
                                         AndAlso lin.IsNull("IDLineaPadre") _
-                                        AndAlso lin.RowState <> DataRowState.Deleted _
                                         Select lin).ToList
         End Select
 
