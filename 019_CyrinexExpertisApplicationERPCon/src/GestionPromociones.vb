@@ -42,7 +42,7 @@ Public Class GestionPromociones
         End If
 
         If RowEditingStateOriginal Then
-            IDPromocionLinea = CInt(Nz(data.IDPromocionLineaActual, data.IDPromocionLineaAnterior))
+            IDPromocionLinea = CInt(IIf(Nz(data.IDPromocionLineaActual, -1) <> -1, data.IDPromocionLineaActual, data.IDPromocionLineaAnterior))
             Me.EliminarPromocion(data, IDPromocionLinea)
         Else
             ' When the row moved to another promotion line, the old line's gifts are removed
@@ -86,11 +86,11 @@ Public Class GestionPromociones
                 ' Despite the list name, these are the gift rows of this article and promotion
                 ' line. Delivery notes leave out return lines.
                 drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
-                                        r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True)).ToList()
+                                        (Not r.IsNull("IDPromocionLinea")) AndAlso r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True)).ToList()
             Case EnumEntidadArticulo.Albaranes
                 drCampo = "QServida"
                 drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
-                                         r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
+                                         (Not r.IsNull("IDPromocionLinea")) AndAlso r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
         End Select
 
         If drsNoRegaloArt.Count > 0 Then
@@ -427,9 +427,9 @@ Public Class GestionPromociones
                 Select Case data.Entidad
                     Case EnumEntidadArticulo.Pedidos
                         BData("Ticket") = True
-                        fila = data.dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = ArticuloCantidadARestar.IDArticulo AndAlso r("Regalo") = False)).ToList()
+                        fila = data.dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = ArticuloCantidadARestar.IDArticulo AndAlso r("Regalo") = False)).ToList()
                     Case EnumEntidadArticulo.Albaranes
-                        fila = data.dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = ArticuloCantidadARestar.IDArticulo AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
+                        fila = data.dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = ArticuloCantidadARestar.IDArticulo AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
                 End Select
                 ' The units go back onto the first paid row of the article through the quantity
                 ' rule. Every column is then copied back, so whatever the rule changed reaches the
@@ -701,7 +701,7 @@ Public Class GestionPromociones
 
                         ' Si ya haya cantidad suficiente para restar y eliminar la linea con regalo del actual
                         Dim BDataQ As New BusinessData(dr)
-                        BDataQ = bh.ApplyBusinessRule(Q, dr(Q) + Math.Abs(PendienteDescontar), BDataQ, BData)
+                        BDataQ = bh.ApplyBusinessRule(Q, dr(Q) - Math.Abs(PendienteDescontar), BDataQ, BData)
                         Dim col As DataColumn
                         For Each col In dr.Table.Columns
                             dr(col.ColumnName) = BDataQ(col.ColumnName)
