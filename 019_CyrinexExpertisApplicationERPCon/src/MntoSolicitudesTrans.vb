@@ -60,20 +60,21 @@ Public Class MntoSolicitudesTrans
     End Sub
 
     Private Sub BloquearDatos()
+        Dim vResultOperador As Boolean = False
         If Me.RecordsState <> Engine.UI.RecordsState.New Then
             ' Runs on every navigation. New records skip the check, so a request being created
             ' always stays fully editable.
-            Dim vResultOperador As Boolean = ExpertisApp.ExecuteTask(Of Long, Boolean)(AddressOf SolicitudTransferenciaLinea.BloquearLineas, CLng(CurrentRow("IDSolicitud")))
-            CommonMembers.BloquearInformacion(PicCabecera, vResultOperador)
-            ' Both branches set the grid flags because the grid is shared across records. A locked
-            ' request would otherwise leave add and delete off for the next, unlocked one.
-            If vResultOperador Then
-                jngLineaTransf.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False
-                jngLineaTransf.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
-            Else
-                jngLineaTransf.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
-                jngLineaTransf.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
-            End If
+            vResultOperador = ExpertisApp.ExecuteTask(Of Long, Boolean)(AddressOf SolicitudTransferenciaLinea.BloquearLineas, CLng(CurrentRow("IDSolicitud")))
+        End If
+        CommonMembers.BloquearInformacion(PicCabecera, vResultOperador)
+        ' Both branches set the grid flags because the grid is shared across records. A locked
+        ' request would otherwise leave add and delete off for the next, unlocked one.
+        If vResultOperador Then
+            jngLineaTransf.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False
+            jngLineaTransf.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
+        Else
+            jngLineaTransf.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
+            jngLineaTransf.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
         End If
     End Sub
 
