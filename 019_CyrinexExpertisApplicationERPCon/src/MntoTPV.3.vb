@@ -38,7 +38,15 @@ Partial Public Class MntoTPV
                 au.EntityName = EntityName
                 au.Name = "AlbCab"
                 Dim aul As New Engine.UpdatedData
-                aul.Data = CType(GrdTPV.DataSource, DataTable)
+                ' Held component lines are appended to a copy of the grid table so they are saved too.
+                Dim dtAul As DataTable = CType(GrdTPV.DataSource, DataTable).Copy()
+                If Not MyDataTPV.MLineasPedidoComp Is Nothing AndAlso MyDataTPV.MLineasPedidoComp.Rows.Count > 0 Then
+                    For Each drComp As DataRow In MyDataTPV.MLineasPedidoComp.Select()
+                        dtAul.Rows.Add(drComp.ItemArray)
+                    Next
+                    MyDataTPV.MLineasPedidoComp.Rows.Clear()
+                End If
+                aul.Data = dtAul
                 aul.EntityName = GrdTPV.EntityName
                 aul.Name = "AlbLin"
                 au.UpdateDataInfo.Add(aul)
@@ -210,7 +218,7 @@ Partial Public Class MntoTPV
                     ' Only the first returned item's NPedido is checked. If that order's number is
                     ' already on any grid line, the whole import is refused.
                     drsL = (From c In dtAlbLin _
-                              Where (ds(0).NPedido = c.Item("NPedido")) _
+                              Where (Not IsDBNull(c.Item("NPedido")) AndAlso ds(0).NPedido = c.Item("NPedido")) _
                               Select c).ToList()
 
                     If drsL.Count > 0 Then
@@ -233,7 +241,7 @@ Partial Public Class MntoTPV
                         If Engine.Global.Nz(dv.IDLineaPedido, 0) <> 0 Then ' o lo que sea para indicar que es un pedido
                             Dim drsLw As List(Of DataRow)
                             drsLw = (From c In dtAlbLin _
-                                     Where (dv.IDLineaPedido = c.Item("IDLineaPedido")) _
+                                     Where (Not IsDBNull(c.Item("IDLineaPedido")) AndAlso dv.IDLineaPedido = c.Item("IDLineaPedido")) _
                                      Select c).ToList()
 
                             If drsLw.Count > 0 Then bIns = False
