@@ -40,7 +40,7 @@ Partial Public Class MntoTPV
                         bd("Ticket") = True
                         ' On an empty grid MAX returns DBNull, so Nz gives 0 and the first
                         ' imported line gets 1.
-                        Dim IDOrdenLinea As Integer = Nz(dtTPV.Compute("MAX(IDOrdenLinea)", Nothing), 0)
+                        Dim IDOrdenLinea As Integer = Math.Max(CInt(Nz(dtTPV.Compute("MAX(IDOrdenLinea)", Nothing), 0)), CInt(Nz(MyDataTPV.MLineasPedidoComp.Compute("MAX(IDOrdenLinea)", Nothing), 0)))
                         For Each objArticuloPedidoTPV As DataArticuloPedidoTPV In ListAPTPV
                             IDOrdenLinea += 1
                             Dim newrow As DataRow = MyDataTPV.MLineasPedidoComp.NewRow
@@ -115,7 +115,11 @@ Partial Public Class MntoTPV
                 ' The Graphics is released before the bitmap is shown.
                 mGraph.Dispose()
                 mGraph = Nothing
+                mImage.Dispose()
+                mMemoryStream.Dispose()
+                Dim mOldImage As Image = PicLogo.Image
                 PicLogo.Image = mBMP
+                If mOldImage IsNot Nothing Then mOldImage.Dispose()
             End If
         End If
     End Sub
@@ -222,7 +226,7 @@ Partial Public Class MntoTPV
         ' With no Params no record was opened, so the management centre, seller and till are
         ' chosen in a dialog.
         If IsNothing(Params) Then
-            Dim mFrmSelCentroGest As New FrmSelCentroGest
+            Using mFrmSelCentroGest As New FrmSelCentroGest
 
             ' Load params
             Dim mDiagRes As DialogResult = mFrmSelCentroGest.ShowDialog()
@@ -255,6 +259,7 @@ Partial Public Class MntoTPV
                 Me.MainPanel.Enabled = False
                 ExpertisApp.GenerateMessage("Debe completar la configuración para realizar ventas.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
             End If
+            End Using
         End If
     End Sub
 
