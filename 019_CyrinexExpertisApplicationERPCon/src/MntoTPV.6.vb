@@ -22,6 +22,9 @@ Partial Public Class MntoTPV
 
     Public WithEvents BtnCodigo As Cyrinex.Expertis.Engine.UI.Button
 
+    Private textoPendienteImpresion As String
+    Private ReadOnly lockImpresion As New Object
+
 #End Region
 
 #Region " Subs "
@@ -124,8 +127,10 @@ Partial Public Class MntoTPV
                 ' TieneRE is read from the current header row, not from the line. The surcharge is
                 ' the base times IVARE / 100, rounded. For example, a base of 100 at IVARE 5.2
                 ' gives 5.2, and a null IVARE gives 0.
+                Dim dRE As Double = 0
                 If CBool(Nz(CurrentRow("TieneRE"), False)) Then
-                    dBruto += xRound((dbi.BaseImponible * Nz(drTIVA(0)("IVARE"), 0)) / 100, Me.MyDataTPV.NDecimalesImporte)
+                    dRE = xRound((dbi.BaseImponible * Nz(drTIVA(0)("IVARE"), 0)) / 100, Me.MyDataTPV.NDecimalesImporte)
+                    dBruto += dRE
 
                 End If
 
@@ -133,7 +138,7 @@ Partial Public Class MntoTPV
                 ' the loop. From then on the total is reassigned from the grid's rounded
                 ' ImportePVP sum plus the surcharge, not accumulated.
                 If Not bEsIVAImcluido Then
-                    dImporteTotal += dbi.BaseImponible + dbi.ImporteIVA + dBruto
+                    dImporteTotal += dbi.BaseImponible + dbi.ImporteIVA + dRE
                 Else
                     dImporteTotal = Nz(Math.Round(Me.GrdTPV.GetTotal(Me.GrdTPV.Columns("ImportePVP"), Janus.Windows.GridEX.AggregateFunction.Sum), 2), 0) + dBruto
                 End If
@@ -394,13 +399,12 @@ Partial Public Class MntoTPV
 
         Dim oInfoImprimirTicket As New InfoImprimirTicket(dttickettpv, dtFormasCobro, dtTipoIVA, IntPuntosVentas, IntPuntosTotales, StrIDTarjeta, CType(Me.CurrentRow("Ticket"), Boolean), MyDataTPV.PagoTotal, MyDataTPV.PagoEntregado, MyDataTPV.PagoCambio)
 
-        ' On the OPOS path the ticket text is stored in MyDataTPV.Ticket before the thread starts,
-        ' because EnviarImpresora reads it from there. Printing runs off the UI thread.
+        ' On the OPOS path the ticket text is handed to the print thread, which stores it in
+        ' MyDataTPV.Ticket because EnviarImpresora reads it from there. Printing runs off the UI thread.
         If MyDataTPV.TicketTPVOPOS Then
-            MyDataTPV.Ticket = TicketTPV.ImprimirOPOS(oInfoImprimirTicket)
             Dim Thread As New Threading.Thread( _
-            New Threading.ThreadStart(AddressOf EnviarImpresora))
-            Thread.Start()
+            New Threading.ParameterizedThreadStart(AddressOf EnviarImpresoraTicket))
+            Thread.Start(TicketTPV.ImprimirOPOS(oInfoImprimirTicket))
         Else
 
             ' The file name carries the centre and machine, so tills sharing the application path
@@ -426,6 +430,7 @@ Partial Public Class MntoTPV
             dImpresion.DocumentName = nombre & ".txt"
             ' Print runs the PrintPage handler before returning, which reads the file. The file
             ' may only be deleted afterwards.
+            textoPendienteImpresion = Nothing
             dImpresion.Print()
 
             RemoveHandler dImpresion.PrintPage, AddressOf PrintPageTicket
@@ -441,12 +446,22 @@ Partial Public Class MntoTPV
         Try
             Dim printer As New Impresora
             printer.Open(1000)
-            printer.Imprimir(MyDataTPV.Ticket.ToString, MyDataTPV.RutaLogoTicket)
-            printer.Cortar(90)
-            printer.close()
+            Try
+                printer.Imprimir(MyDataTPV.Ticket.ToString, MyDataTPV.RutaLogoTicket)
+                printer.Cortar(90)
+            Finally
+                printer.close()
+            End Try
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub EnviarImpresoraTicket(ByVal ticket As Object)
+        SyncLock lockImpresion
+            MyDataTPV.Ticket = ticket
+            EnviarImpresora()
+        End SyncLock
     End Sub
 
     Protected Overridable Sub PrintPageTicket(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -466,11 +481,15 @@ Partial Public Class MntoTPV
 
         ' A fixed-width font keeps the column layout of the text ticket aligned.
         Dim fuente As Font = New Font("Courier New", 8)
-        ' Reads with the system ANSI code page.
-        Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
         Dim facturatxt As String
-        facturatxt = objReader.ReadToEnd()
-        objReader.Close()
+        If textoPendienteImpresion Is Nothing Then
+            ' Reads with the system ANSI code page.
+            Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
+            facturatxt = objReader.ReadToEnd()
+            objReader.Close()
+        Else
+            facturatxt = textoPendienteImpresion
+        End If
 
         ' cantidadEnPagina receives how many characters of the text fit inside the margin bounds.
         e.Graphics.MeasureString(facturatxt, fuente, e.MarginBounds.Size, StringFormat.GenericTypographic, cantidadEnPagina, cantidadEnLinea)
@@ -479,6 +498,7 @@ Partial Public Class MntoTPV
         e.Graphics.DrawString(facturatxt, fuente, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
 
         facturatxt = facturatxt.Substring(cantidadEnPagina)
+        textoPendienteImpresion = facturatxt
 
         'Indicamos que aún hay mas texto
 
@@ -503,12 +523,10 @@ Partial Public Class MntoTPV
         oInfoImprimirTicket.TipoIVA = dtTipoIVA
 
         If MyDataTPV.TicketTPVOPOS Then
-            ' The thread is created first, but the ticket text is stored before Start, which is
-            ' what EnviarImpresora needs.
+            ' The ticket text is passed to Start, and the thread stores it for EnviarImpresora.
             Dim Thread As New Threading.Thread( _
-          New Threading.ThreadStart(AddressOf EnviarImpresora))
-            MyDataTPV.Ticket = TicketTPVRegalo.ImprimirOPOS(oInfoImprimirTicket)
-            Thread.Start()
+          New Threading.ParameterizedThreadStart(AddressOf EnviarImpresoraTicket))
+            Thread.Start(TicketTPVRegalo.ImprimirOPOS(oInfoImprimirTicket))
         Else
             Dim nombre As String = ExpertisApp.Path() + "\AlbaranVtaTPVTicketRegalo"
             If Length(Me.MyDataTPV.IDCentroGestion) > 0 Then
@@ -526,6 +544,7 @@ Partial Public Class MntoTPV
             dImpresion.DefaultPageSettings.Margins.Left = 0
             dImpresion.DefaultPageSettings.Margins.Right = 0
             AddHandler dImpresion.PrintPage, AddressOf PrintPageTicketRegalo
+            textoPendienteImpresion = Nothing
             dImpresion.DocumentName = nombre & ".txt"
             dImpresion.Print()
             RemoveHandler dImpresion.PrintPage, AddressOf PrintPageTicketRegalo
@@ -550,10 +569,14 @@ Partial Public Class MntoTPV
         End If
 
         Dim fuente As Font = New Font("Courier New", 8)
-        Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
         Dim facturatxt As String
-        facturatxt = objReader.ReadToEnd()
-        objReader.Close()
+        If textoPendienteImpresion Is Nothing Then
+            Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
+            facturatxt = objReader.ReadToEnd()
+            objReader.Close()
+        Else
+            facturatxt = textoPendienteImpresion
+        End If
 
         e.Graphics.MeasureString(facturatxt, fuente, e.MarginBounds.Size, StringFormat.GenericTypographic, cantidadEnPagina, cantidadEnLinea)
 
@@ -561,6 +584,7 @@ Partial Public Class MntoTPV
         e.Graphics.DrawString(facturatxt, fuente, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
 
         facturatxt = facturatxt.Substring(cantidadEnPagina)
+        textoPendienteImpresion = facturatxt
 
         'Indicamos que aún hay mas texto
 
@@ -583,9 +607,8 @@ Partial Public Class MntoTPV
 
         If MyDataTPV.TicketTPVOPOS Then
             Dim Thread As New Threading.Thread( _
-            New Threading.ThreadStart(AddressOf EnviarImpresora))
-            MyDataTPV.Ticket = TicketTPVVale.ImprimirOPOS(oInfoImprimirTicket)
-            Thread.Start()
+            New Threading.ParameterizedThreadStart(AddressOf EnviarImpresoraTicket))
+            Thread.Start(TicketTPVVale.ImprimirOPOS(oInfoImprimirTicket))
 
         Else
             Dim nombre As String = ExpertisApp.Path() + "\AlbaranVtaTPVTicketVale"
@@ -604,6 +627,7 @@ Partial Public Class MntoTPV
             dImpresion.DefaultPageSettings.Margins.Left = 0
             dImpresion.DefaultPageSettings.Margins.Right = 0
             AddHandler dImpresion.PrintPage, AddressOf PrintPageTicketVale
+            textoPendienteImpresion = Nothing
             dImpresion.DocumentName = nombre & ".txt"
             dImpresion.Print()
 
@@ -630,10 +654,14 @@ Partial Public Class MntoTPV
         End If
 
         Dim fuente As Font = New Font("Courier New", 8)
-        Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
         Dim facturatxt As String
-        facturatxt = objReader.ReadToEnd()
-        objReader.Close()
+        If textoPendienteImpresion Is Nothing Then
+            Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
+            facturatxt = objReader.ReadToEnd()
+            objReader.Close()
+        Else
+            facturatxt = textoPendienteImpresion
+        End If
 
         e.Graphics.MeasureString(facturatxt, fuente, e.MarginBounds.Size, StringFormat.GenericTypographic, cantidadEnPagina, cantidadEnLinea)
 
@@ -641,6 +669,7 @@ Partial Public Class MntoTPV
         e.Graphics.DrawString(facturatxt, fuente, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
 
         facturatxt = facturatxt.Substring(cantidadEnPagina)
+        textoPendienteImpresion = facturatxt
 
         'Indicamos que aún hay mas texto
 
