@@ -29,8 +29,10 @@ Partial Public Class MntoTPV
                 ' The ticket buffer is refilled before Start so the new thread reads this
                 ' text. MostrarDisplay reads MyDataTPV.Ticket when it runs, so a later call
                 ' can change what an earlier thread shows.
-                MyDataTPV.Ticket.Remove(0, MyDataTPV.Ticket.Length)
-                MyDataTPV.Ticket.AppendLine(Texto)
+                SyncLock MyDataTPV.Ticket
+                    MyDataTPV.Ticket.Remove(0, MyDataTPV.Ticket.Length)
+                    MyDataTPV.Ticket.AppendLine(Texto)
+                End SyncLock
                 MyThread.Start()
             Catch ex As Exception
 
@@ -60,8 +62,15 @@ Partial Public Class MntoTPV
         Try
             Dim Display As New Display
             Display.Open(1000)
-            Display.MostrarDisplay(MyDataTPV.Ticket.ToString)
-            Display.close()
+            Try
+                Dim TextoTicket As String
+                SyncLock MyDataTPV.Ticket
+                    TextoTicket = MyDataTPV.Ticket.ToString
+                End SyncLock
+                Display.MostrarDisplay(TextoTicket)
+            Finally
+                Display.close()
+            End Try
         Catch ex As Exception
 
         End Try
@@ -71,8 +80,11 @@ Partial Public Class MntoTPV
         Try
             Dim Display As New Display
             Display.Open(1000)
-            Display.MostrarDisplay(String.Empty)
-            Display.close()
+            Try
+                Display.MostrarDisplay(String.Empty)
+            Finally
+                Display.close()
+            End Try
         Catch ex As Exception
 
         End Try
