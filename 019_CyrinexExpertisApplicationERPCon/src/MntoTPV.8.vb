@@ -89,8 +89,8 @@ Partial Public Class MntoTPV
                     End With
                     If oDlg.ShowDialog() = DialogResult.OK Then
                         ' Existing batches are only viewed or edited here; NumLotesAsignados is
-                        ' reset to 0 after OK.
-                        GrdTPV.SetValue("NumLotesAsignados", 0)
+                        ' set from the batches stored for the line after OK.
+                        GrdTPV.SetValue("NumLotesAsignados", oBop.Filter(New NumberFilterItem("IDLineaAlbaran", GrdTPV.GetValue("IDLineaAlbaran")), Nothing, Nothing).Rows.Count)
                     End If
                 Else
                     Dim oDlgTPV As New frmLote()
@@ -397,7 +397,7 @@ Partial Public Class MntoTPV
             End If
         End If
 
-        If mConex IsNot Nothing Then RemoveHandler mConex.ConnectEvent, AddressOf connectionChecker_ConnectEvent
+        If mConex IsNot Nothing AndAlso Not e.Cancel Then RemoveHandler mConex.ConnectEvent, AddressOf connectionChecker_ConnectEvent
 
 
     End Sub
