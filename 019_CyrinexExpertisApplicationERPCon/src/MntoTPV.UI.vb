@@ -118,10 +118,10 @@ Partial Public Class MntoTPV
                 End If
             End If
         End If
-        ' Totals, visible columns and focus are refreshed even when the tariff was not
-        ' applied.
+        ' Totals, visible columns (when a ticket flag is present) and focus are refreshed
+        ' even when the tariff was not applied.
         Me.RefreshQuanityAmounts()
-        Me.CheckColumnsPVP()
+        If Not Me.CurrentRow Is Nothing AndAlso Not IsDBNull(Me.CurrentRow("Ticket")) Then Me.CheckColumnsPVP()
         Me.PosicionarArticuloIntro()
     End Sub
 
