@@ -17,6 +17,11 @@ Partial Public Class MntoTPVPV
     Public WithEvents BtnUpArt As Cyrinex.Expertis.Engine.UI.Button
     Public WithEvents BtnDownArt As Cyrinex.Expertis.Engine.UI.Button
 
+    Private mFontBi As New Font("Verdana", 32, FontStyle.Bold)
+    Private mFontIva As New Font("Verdana", 10, FontStyle.Bold)
+    Private mFontBI2 As New Font("Verdana", 10, FontStyle.Regular)
+    Private mFontTxtCod As New Font("Verdana", 16, FontStyle.Regular)
+
 #Region " Load Layout "
 
     Protected Overridable Sub MntoTPVPV_BusinessCalling(ByVal sender As Object, ByVal e As BusinessCallingEventArgs) _
@@ -98,6 +103,8 @@ Partial Public Class MntoTPVPV
         ' The Graphics object is disposed, and only the scaled bitmap is kept by PicLogo.
         miniG.Dispose()
         miniG = Nothing
+        imgLogo.Dispose()
+        StreamLogo.Dispose()
 
         PicLogo.Image = logo
     End Sub
@@ -150,17 +157,17 @@ Partial Public Class MntoTPVPV
     End Sub
 
     Protected Overridable Sub ConfigureFonts()
-        Dim fontBi As New Font("Verdana", 32, FontStyle.Bold)
+        Dim fontBi As Font = mFontBi
         Me.LblMainQuantity.Font = fontBi
 
-        Dim fontIva As New Font("Verdana", 10, FontStyle.Bold)
+        Dim fontIva As Font = mFontIva
         Me.LblIVA.Font = fontIva
 
-        Dim fontBI2 As New Font("Verdana", 10, FontStyle.Regular)
+        Dim fontBI2 As Font = mFontBI2
         Me.LblBI.Font = fontBI2
         Me.LblUnits.Font = fontBI2
         Me.cboTarifa.Font = fontBI2
-        Dim fontTxtCod As New Font("Verdana", 16, FontStyle.Regular)
+        Dim fontTxtCod As Font = mFontTxtCod
         Me.TxtCodigo.Font = fontTxtCod
     End Sub
 
