@@ -333,8 +333,11 @@ Partial Public Class MntoTPVPV
 
         ' Draws as much of the text as will fit on the page.
         e.Graphics.DrawString(text, printFont, System.Drawing.Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        printFont.Dispose()
         ' Remove the portion of the text that has been printed.
         text = text.Substring(charsFitted)
+        ' The file keeps only the text still to print, so the next page starts where this one ended.
+        File.WriteAllText(pathdoc & ".txt", text, System.Text.Encoding.Default)
         e.HasMorePages = text.Length > 0
     End Sub
 
@@ -476,7 +479,9 @@ Partial Public Class MntoTPVPV
                         ' Rebuilds the entry as quantity, multiplier character and code,
                         ' replacing any earlier quantity. CStr follows the current culture, so
                         ' 2.5 becomes "2,5" where the decimal separator is a comma.
-                        Me.TxtCodigo.Text = CStr(dCantidad) & gest.cnCHAR_MULTIPLICADOR & dArticuloIntro.CodArticulo & String.Empty
+                        If Not dArticuloIntro Is Nothing Then
+                            Me.TxtCodigo.Text = CStr(dCantidad) & gest.cnCHAR_MULTIPLICADOR & dArticuloIntro.CodArticulo & String.Empty
+                        End If
                     End If
                 Else
                     ' Ctrl+F2 is passed on as a dialog key. Only the key code is sent, without
