@@ -201,6 +201,8 @@ Partial Public Class MntoTPVPV
     ''' </summary>
     Protected Overridable Function SearchBackCategory(ByVal lstCateg As List(Of DataArticleCategories)) As DataArticleCategories
 
+        If lstCateg Is Nothing Then Return Nothing
+
         For Each cat As DataArticleCategories In lstCateg
 
             If cat.IDCategoria = Me.mActualCategID Then
@@ -466,10 +468,13 @@ Partial Public Class MntoTPVPV
 
             ' Any failure while opening, printing or cutting is swallowed, so a printer error
             ' never reaches the caller.
-            Impresora.Imprimir(Me.Ticket.ToString, "")
+            Try
+                Impresora.Imprimir(Me.Ticket.ToString, "")
 
-            Impresora.Cortar(90)
-            Impresora.close()
+                Impresora.Cortar(90)
+            Finally
+                Impresora.close()
+            End Try
 
         Catch ex As Exception
 
