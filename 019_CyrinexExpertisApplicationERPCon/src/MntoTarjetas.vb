@@ -10,6 +10,8 @@ Imports Cyrinex.Expertis.Engine.BE
 
 Public Class MntoTarjetas
 
+    Private mTextoPendiente As String = Nothing
+
 #Region " Overridables "
 
     Protected Overridable Sub ConfigForm()
@@ -128,6 +130,7 @@ Public Class MntoTarjetas
             pdpTickets.DefaultPageSettings.Margins.Right = 0
             AddHandler pdpTickets.PrintPage, AddressOf PrintPageTicketVale
             pdpTickets.DocumentName = strTextoTicket
+            mTextoPendiente = Nothing
             pdpTickets.Print()
             RemoveHandler pdpTickets.PrintPage, AddressOf PrintPageTicketVale
             pdpTickets.Dispose()
@@ -147,18 +150,27 @@ Public Class MntoTarjetas
         ' A monospaced font keeps the 40-character ticket columns aligned.
         Dim frFonte As New Font("Courier New", 8)
 
-        Dim srFichero As New StreamReader(strTextoTicket & ".txt", System.Text.Encoding.Default)
-        Dim texto As String = srFichero.ReadToEnd()
-        srFichero.Close()
+        Dim texto As String = mTextoPendiente
+        If texto Is Nothing Then
+            Dim srFichero As New StreamReader(strTextoTicket & ".txt", System.Text.Encoding.Default)
+            texto = srFichero.ReadToEnd()
+            srFichero.Close()
+        End If
 
         ' Returns how many characters fit in the margin bounds in cubColumnas; the rest is what
         ' remains for another page.
         e.Graphics.MeasureString(texto, frFonte, e.MarginBounds.Size, StringFormat.GenericTypographic, cubColumnas, filFilas)
         e.Graphics.DrawString(texto, frFonte, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
         texto = texto.Substring(cubColumnas)
+        frFonte.Dispose()
 
         ' Hay más páginas si el tamaño del texto es superior a cero
         e.HasMorePages = texto.Length > 0
+        If e.HasMorePages Then
+            mTextoPendiente = texto
+        Else
+            mTextoPendiente = Nothing
+        End If
     End Sub
 
     Protected Overridable Sub SaldarTarjetaVale()
