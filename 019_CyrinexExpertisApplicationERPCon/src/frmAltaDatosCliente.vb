@@ -191,7 +191,7 @@ Public Class frmAltaDatosCliente
             End If
         Next
         If keyData = Keys.Escape Then Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        MyBase.ProcessDialogKey(keyData)
+        Return MyBase.ProcessDialogKey(keyData)
     End Function
 
     Protected Overridable Sub frmAltaDatosCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
