@@ -771,7 +771,7 @@ Public Class frmCobrar
                 dtFormaPago = CType(Me.GrdFormasPago.DataSource, DataTable)
 
                 Dim Filas As DataRow()
-                Filas = dtFormaPago.Select("Entrega > 0")
+                Filas = dtFormaPago.Select("Entrega <> 0")
                 If Filas.Length > 0 Then
                     ExpertisApp.GenerateMessage("Para la devolución en efectivo sólo se permite esta forma de pago y no en varias.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     For Each Fila As DataRow In Filas
@@ -840,7 +840,7 @@ Public Class frmCobrar
                 dtFormaPago = CType(Me.GrdFormasPago.DataSource, DataTable)
 
                 Dim Filas As DataRow()
-                Filas = dtFormaPago.Select("Entrega > 0")
+                Filas = dtFormaPago.Select("Entrega <> 0")
                 If Filas.Length > 0 Then
                     ExpertisApp.GenerateMessage("Para la devolución en tarjeta sólo se permite esta forma de pago y no en varias.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     For Each Fila As DataRow In Filas
@@ -1221,9 +1221,8 @@ Public Class frmCobrar
                 Me.TxtInputData.Text &= CType(sender, Cyrinex.Expertis.Engine.UI.Button).Tag
             Case Is = "C"
                 If Me.TxtInputData.Text.Length > 0 Then
-                    ' The number is converted before cutting, but the length comes from the typed
-                    ' text. Where comma is the decimal separator, "1,00" becomes "1" in one press.
-                    Me.TxtInputData.Text = Microsoft.VisualBasic.Left(CDbl(Me.TxtInputData.Text), Me.TxtInputData.Text.Length - 1)
+                    ' The last keyed character is cut from the typed text, so "1,00" becomes "1,0".
+                    Me.TxtInputData.Text = Microsoft.VisualBasic.Left(Me.TxtInputData.Text, Me.TxtInputData.Text.Length - 1)
                 End If
             Case Is = "CE"
                 Me.TxtInputData.Text = String.Empty
