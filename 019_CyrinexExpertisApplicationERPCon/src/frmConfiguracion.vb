@@ -2,7 +2,7 @@ Option Compare Text
 Imports Cyrinex.Expertis.Application.ERP.CommonClasses.CommonMembers
 Public Class frmConfiguracion
 #Region "Miembros"
-    Private MIDInfo As Guid
+    Private MGuidsSimulacion As New System.Collections.Generic.List(Of Guid)
 #End Region
 
 #Region "Propiedades"
@@ -49,7 +49,10 @@ Public Class frmConfiguracion
         ' Detach first, so the handler stays tied to this one preview window, then unmark the
         ' simulation by its guid.
         RemoveHandler DirectCast(sender, Form).Closed, AddressOf FrmActionClosed
-        DesmarcarRegistro(MIDInfo, Engine.FilterType.Guid)
+        For Each IDInfo As Guid In MGuidsSimulacion
+            DesmarcarRegistro(IDInfo, Engine.FilterType.Guid)
+        Next
+        MGuidsSimulacion.Clear()
     End Sub
 #End Region
 
@@ -90,9 +93,9 @@ Public Class frmConfiguracion
 
         If frmSalida.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim DataInfoCaja As Business.Financiero.DataSimulacionContableInfoCaja = frmSalida.DataInfoConta
-            ' A single field read when the preview closes, so opening another movement before the
-            ' first preview closes replaces the guid that gets unmarked.
-            MIDInfo = DataInfoCaja.GuidSimulacion
+            ' OpenForm returns the preview already open, if any, so every guid marked while it
+            ' is open is kept and all of them are unmarked when it closes.
+            MGuidsSimulacion.Add(DataInfoCaja.GuidSimulacion)
             Dim FrmAction As System.Windows.Forms.Form
 
             FrmAction = Engine.UI.ExpertisApp.OpenForm("CISIMUCont", Nothing, DataInfoCaja, Me)
