@@ -30,6 +30,7 @@ Public Class frmDatosCliente
     Protected MBlnCambiandoCliente As Boolean
     Protected MBlnCambiandoTarjeta As Boolean
     Protected mblnLoading As Boolean
+    Private mblnCambiandoPais As Boolean
 #End Region
 
 #Region " Windows Form Designer generated code "
@@ -397,6 +398,9 @@ Public Class frmDatosCliente
                 dtTarjeta = bpTarjeta.Filter(New FilterItem("IDCliente", FilterOperator.Equal, e.Selected.Rows(0)("IDCliente")), Nothing, Nothing)
                 If Not dtTarjeta Is Nothing AndAlso dtTarjeta.Rows.Count > 0 Then
                     AdvIDTarjetaFidelizacion.Value = dtTarjeta.Rows(0)("IDTarjetaFidelizacion")
+                    MStTPVInfo.DrCabecera("IDTarjetaFidelizacion") = AdvIDTarjetaFidelizacion.Text
+                Else
+                    MStTPVInfo.DrCabecera("IDTarjetaFidelizacion") = DBNull.Value
                 End If
 
                 ' This looks up the client's default shipping address (Envio = 1 and
@@ -610,16 +614,18 @@ Public Class frmDatosCliente
     Protected Overridable Sub txtDescPais_TextChanged _
         (ByVal sender As Object, ByVal e As EventArgs) _
         Handles txtDescPais.TextChanged
-        If Length(txtDescPais.Text) > 0 Then
+        If Length(txtDescPais.Text) > 0 AndAlso Not mblnCambiandoPais Then
             Dim dtPais As DataTable
 
             Dim bpPais As New Pais
             dtPais = bpPais.SelOnPrimaryKey(txtDescPais.Text)
+            mblnCambiandoPais = True
             If Not dtPais Is Nothing AndAlso dtPais.Rows.Count > 0 Then
                 txtDescPais.Text = CType(dtPais.Rows(0)("DescPais"), String)
             Else
                 txtDescPais.Text = String.Empty
             End If
+            mblnCambiandoPais = False
         End If
     End Sub
 
