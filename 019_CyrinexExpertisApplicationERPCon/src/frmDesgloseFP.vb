@@ -89,12 +89,23 @@ Public Class frmDesgloseFP
         ' The hint labels are the buttons' only child controls, so Clear removes just them.
         If e.KeyCode = Keys.ControlKey Then
             If Me.btnBorrarPago.Controls.Count > 0 Then
-                Me.btnBorrarPago.Controls.Clear()
+                QuitarEtiquetas(Me.btnBorrarPago)
             End If
             If Me.BtnCancelar.Controls.Count > 0 Then
-                Me.BtnCancelar.Controls.Clear()
+                QuitarEtiquetas(Me.BtnCancelar)
             End If
         End If
+    End Sub
+
+    Private Sub QuitarEtiquetas(ByVal c As Control)
+        Dim etiquetas(c.Controls.Count - 1) As Control
+        c.Controls.CopyTo(etiquetas, 0)
+        c.Controls.Clear()
+        For Each ctl As Control In etiquetas
+            Dim f As System.Drawing.Font = ctl.Font
+            ctl.Dispose()
+            f.Dispose()
+        Next
     End Sub
 #End Region
 
