@@ -169,7 +169,7 @@ Public Class frmDevolucionTPV
                 Dim dtCliCab As DataTable
                 ' Under Option Compare Text these customer codes are compared without regard
                 ' to case.
-                If MDtBusqueda.Rows(0)("IDCliente") <> Me.SelDataTPV.HeaderNewRow(0)("IDCliente") Then
+                If MDtBusqueda.Rows.Count > 0 AndAlso MDtBusqueda.Rows(0)("IDCliente") <> Me.SelDataTPV.HeaderNewRow(0)("IDCliente") Then
                     dtCliCab = oCliNuevo.SelOnPrimaryKey(MDtBusqueda.Rows(0)("IDCliente"))
                     If Not dtCliCab Is Nothing AndAlso dtCliCab.Rows.Count > 0 Then
                         If Length(dtCliCab.Rows(0)("IDContadorAbono")) > 0 Then
@@ -224,11 +224,13 @@ Public Class frmDevolucionTPV
                 Dim dtF As DataTable = (New DataEngine).Filter("vFrmTPVAlbaranFormaPago", _Fil)
                 mSelDataTPV.MFormasPagoDevolTPV = dtF
                 Dim dt As DataTable = dtFT.Clone
+                Dim clavesComentario As New Generic.List(Of String)
                 For Each d As DataRow In r
                     dt.Rows.Add(d.ItemArray)
                     ' For each checked line, comment-type lines of the same ticket, order and
-                    ' tax type with no parent line are added as gift rows. Two checked lines
-                    ' sharing order and tax type add the same lines twice.
+                    ' tax type with no parent line are added as gift rows. Lines for an order
+                    ' and tax type already handled are added only once.
+                    Dim clave As String = Nz(d("IDPedido"), "") & "|" & Nz(d("IDTipoIVA"), "")
                     Dim f As New Filter
                     f.Add("IDAlbaran", FilterOperator.Equal, d("IDAlbaran"))
                     f.Add("IDPedido", FilterOperator.Equal, d("IDPedido"))
@@ -236,7 +238,8 @@ Public Class frmDevolucionTPV
                     f.Add("IDTipoIVA", FilterOperator.Equal, d("IDTipoIVA"))
                     f.Add(New IsNullFilterItem("IDLineaPadre"))
                     Dim dtl = (New AlbaranVentaLinea).Filter(f)
-                    If Not dtl Is Nothing AndAlso dtl.Rows.Count > 0 Then
+                    If Not dtl Is Nothing AndAlso dtl.Rows.Count > 0 AndAlso Not clavesComentario.Contains(clave) Then
+                        clavesComentario.Add(clave)
                         For Each rr As DataRow In dtl.Select
                             Dim ra As DataRow = dt.NewRow
                             ' Only columns present in both tables are copied; the rest stay
@@ -343,21 +346,34 @@ Public Class frmDevolucionTPV
         If e.KeyCode = Keys.ControlKey Then
             For Each ct As Windows.Forms.Control In FrmTicket.Controls
                 If TypeOf ct Is Button Then
-                    If ct.Controls.Count > 0 Then ct.Controls.Clear()
+                    If ct.Controls.Count > 0 Then QuitarEtiquetas(ct)
                 End If
             Next
-            If TxtTicket.Controls.Count > 0 Then TxtTicket.Controls.Clear()
+            If TxtTicket.Controls.Count > 0 Then QuitarEtiquetas(TxtTicket)
             If GrdArticulos.Controls.Count > 0 Then
                 For Each ct As Windows.Forms.Control In GrdArticulos.Controls
                     If TypeOf ct Is Label Then
                         ' Only the first Label in the grid is removed; Exit For also stops the
                         ' loop right after the collection changes.
+                        Dim fnt As Font = ct.Font
                         GrdArticulos.Controls.Remove(ct)
+                        ct.Dispose()
+                        fnt.Dispose()
                         Exit For
                     End If
                 Next
             End If
         End If
+    End Sub
+
+    Private Sub QuitarEtiquetas(ByVal padre As Windows.Forms.Control)
+        For i As Integer = padre.Controls.Count - 1 To 0 Step -1
+            Dim c As Windows.Forms.Control = padre.Controls(i)
+            Dim fnt As Font = c.Font
+            padre.Controls.RemoveAt(i)
+            c.Dispose()
+            fnt.Dispose()
+        Next
     End Sub
 
     Private Sub TxtTicket_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTicket.GotFocus
