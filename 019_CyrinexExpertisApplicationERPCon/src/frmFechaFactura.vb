@@ -28,9 +28,9 @@ Public Class frmFechaFactura
     ''' </summary>
     Private Sub frmFechaFactura_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ClbFecha.Value = FechaFact
-        CmbContador.Value = IDContador
         ' The list holds only the counters for FacturaVentaCabecera.
         CmbContador.DataSource = ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf Business.General.Contador.CounterDt, "FacturaVentaCabecera")
+        CmbContador.Value = IDContador
     End Sub
 
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
