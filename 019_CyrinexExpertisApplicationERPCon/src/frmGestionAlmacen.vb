@@ -110,6 +110,7 @@ Public Class frmGestionAlmacen
         Me.AdvCaract5.Value = Nothing
         Me.AdvCaract5.Text = String.Empty
         Me.GrdStock.DataSource = Nothing
+        Me.txtStockFisico.Text = 0
         Me.BtnLimpiar.Enabled = False
         Me.TxtCodigo.Focus()
 
