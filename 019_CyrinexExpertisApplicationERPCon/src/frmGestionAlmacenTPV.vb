@@ -19,6 +19,7 @@ Public Class frmGestionAlmacenTPV
 
 #Region "Declaraciones"
     Private MSelDataTPV As DataTPV
+    Private mEtiquetasAtajo As New List(Of Label)
 
     ''' <summary>
     ''' Must be set before the form loads: LoadButtons and Action_Solicitud read it without a
@@ -308,6 +309,8 @@ Public Class frmGestionAlmacenTPV
         TxtCaract5.Text = String.Empty
 
         GrdStock.DataSource = Nothing
+        txtStockFisico.Text = 0
+        Me.GrdTarifas.DataSource = Nothing
 
         TxtCodigo.Focus()
     End Sub
@@ -333,6 +336,15 @@ Public Class frmGestionAlmacenTPV
         Next
     End Sub
 
+    Private Sub LiberarEtiquetasAtajo()
+        For Each lbl As Label In mEtiquetasAtajo
+            Dim fnt As Drawing.Font = lbl.Font
+            lbl.Dispose()
+            fnt.Dispose()
+        Next
+        mEtiquetasAtajo.Clear()
+    End Sub
+
     ''' <summary>
     ''' Releasing Ctrl removes the shortcut overlays added in KeyDown.
     ''' </summary>
@@ -350,6 +362,7 @@ Public Class frmGestionAlmacenTPV
                     If ctrlF.Controls.Count > 0 Then ctrlF.Controls.Clear()
                 End If
             Next
+            LiberarEtiquetasAtajo()
         End If
     End Sub
 
@@ -376,6 +389,7 @@ Public Class frmGestionAlmacenTPV
                 If ctrlB.Controls.Count = 0 Then
                     lblMouse = New Label
                     ctrlB.Controls.Add(lblMouse)
+                    mEtiquetasAtajo.Add(lblMouse)
 
                     lblMouse.Text = ctrlB.ToolTipText
                     lblMouse.Font = New Drawing.Font("Verdana", 14, Drawing.FontStyle.Bold)
@@ -395,6 +409,7 @@ Public Class frmGestionAlmacenTPV
                     If ctrlF.Controls.Count = 0 Then
                         lblMouseFrame = New Label
                         ctrlF.Controls.Add(lblMouseFrame)
+                        mEtiquetasAtajo.Add(lblMouseFrame)
 
                         lblMouseFrame.Text = CType(ctrlF, Button).ToolTipText
                         lblMouseFrame.Font = New Drawing.Font("Verdana", 6, Drawing.FontStyle.Bold)
@@ -462,6 +477,7 @@ Public Class frmGestionAlmacenTPV
                     If ctrlF.Controls.Count > 0 Then ctrlF.Controls.Clear()
                 End If
             Next
+            LiberarEtiquetasAtajo()
 
             For Each ctrlF In frmBusqueda.Controls
                 If TypeOf ctrlF Is Button Then
