@@ -63,13 +63,12 @@ Public Class frmGestionCaja
         End If
 
         If Length(MFechaDesde) > 0 Then
-            ' Both date bounds are compared as text, so the range only holds if the strings passed
-            ' in sort in date order.
-            MFilter.Add("FechaAlbaran", FilterOperator.MoreThanOrEqual, MFechaDesde, FilterType.String)
+            ' Both date bounds are converted to dates, so the range is compared in date order.
+            MFilter.Add("FechaAlbaran", FilterOperator.MoreThanOrEqual, CDate(MFechaDesde), FilterType.DateTime)
         End If
 
         If Length(MFechaHasta) > 0 Then
-            MFilter.Add("FechaAlbaran", FilterOperator.LessThanOrEqual, MFechaHasta, FilterType.String)
+            MFilter.Add("FechaAlbaran", FilterOperator.LessThanOrEqual, CDate(MFechaHasta), FilterType.DateTime)
         End If
 
         ' The total is summed from the table passed in DtDatos, not read through MFilter. The
