@@ -26,6 +26,7 @@ Public Class frmMultFormasPago
     Private MStrDescVend As String
     Private MEnTipoFP As EnumTipoFormasPagoTPV
     Private MBlnEditandogrid As Boolean
+    Private MBlnValeParamOK As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -105,11 +106,14 @@ Public Class frmMultFormasPago
         TxtDescVendedor.Text = MStrDescVend
 
         NtbTotal.Value = MDblTotal
-        NtbEntrega.Value = 0
-        ' Sign rule used throughout: change = delivered - total. A negative value is still owed
-        ' and shows red, a positive value is change due and shows blue. Example: total 50,
-        ' delivered 60 gives change 10.
-        NtbCambio.Value = MDblTotal * -1
+        Dim DteFP As DataTable = TryCast(GrdFormasPago.DataSource, DataTable)
+        If DteFP Is Nothing OrElse DteFP.Rows.Count <> 1 Then
+            NtbEntrega.Value = 0
+            ' Sign rule used throughout: change = delivered - total. A negative value is still owed
+            ' and shows red, a positive value is change due and shows blue. Example: total 50,
+            ' delivered 60 gives change 10.
+            NtbCambio.Value = MDblTotal * -1
+        End If
 
         ' Aplicar estilo cambio
         AplicarEstilo(NtbCambio.Value)
@@ -220,6 +224,11 @@ Public Class frmMultFormasPago
                     DrIn.Delete()
                 Next
                 DteIn.AcceptChanges()
+                If DteIn.Rows.Count = 0 Then
+                    ExpertisApp.GenerateMessage("No se ha configurado una forma de pago tarjeta predeterminada para el centro de gestión: |.|Por favor, revise los datos.", MessageBoxButtons.OK, MessageBoxIcon.Warning, MStrCentroGest, ControlChars.NewLine)
+                    Me.DialogResult = DialogResult.Cancel
+                    Exit Sub
+                End If
                 ' Poner en entrega la cantidad total
                 DteIn.Rows(0)("Entrega") = MDblTotal
                 GrdFormasPago.DataSource = DteIn
@@ -296,7 +305,10 @@ Public Class frmMultFormasPago
                                                 MessageBoxButtons.OK, MessageBoxIcon.Information) = DialogResult.OK Then
 
                                 GenerarValeParam((NtbTotal.Value - (Frm.Importe + Nz(NtbEntrega.Value, 0))) * -1)
-                                Drs(0).Item("Entrega") = NtbTotal.Value
+                                If Not MBlnValeParamOK Then
+                                    Exit Sub
+                                End If
+                                Drs(0).Item("Entrega") += NtbTotal.Value - Nz(NtbEntrega.Value, 0)
                                 NtbEntrega.Value = NtbTotal.Value
                                 NtbCambio.Value = 0
                             End If
@@ -375,6 +387,7 @@ Public Class frmMultFormasPago
         'todo esto si cuando antes las restricciones se ha metido un vale en la lista
         'En este caso hay que contemplar la posibilidad de que se intente devolver más cantidad 
         Dim Frm As frmGenerarVale
+        MBlnValeParamOK = False
 
         ' Only a positive amount can be issued. Zero or negative shows a warning and opens
         ' nothing.
@@ -397,6 +410,7 @@ Public Class frmMultFormasPago
                 ' Only one generated voucher is allowed at a time. The button comes back only
                 ' through BorrarValeGenerado.
                 BtnGenerarVale.Visible = False
+                MBlnValeParamOK = True
                 FrmSepBorrar.Visible = True
 
             End If
