@@ -167,7 +167,7 @@ Public Class frmPedirValeTPV
         ElseIf SCommand = "CE" Then
             Me.TxtInputData.Text = String.Empty
         ElseIf SCommand = "ACEPTARDATOS" Then
-            NtbImporte.Value = CType(TxtInputData.Text, Double)
+            If Length(TxtInputData.Text) > 0 Then NtbImporte.Value = CType(TxtInputData.Text, Double)
             ' Focusing NtbImporte fires GotFocus, which copies the value back into the display.
             ' The clear on the next line must come after it.
             NtbImporte.Focus()
