@@ -99,6 +99,7 @@ Public Class frmPuntosMarketing
         Dim dr As DataRow
 
         DtArticulosCanjeables = CType(Me.gridArticulosMarketing.DataSource, DataTable)
+        If DtArticulosCanjeables Is Nothing Then Return 0
 
         For Each dr In DtArticulosCanjeables.Select
             ' Adds each article's point value times its quantity, e.g. 2 × 50 + 1 × 100 = 200.
