@@ -101,6 +101,7 @@ Public Class frmPuntosMarketingTPV
     End Sub
     Private Function SumarPuntosArticulos() As Integer
         Dim ltab As DataTable = gridArticulosMarketing.DataSource
+        If ltab Is Nothing Then Return 0
         Dim LSuma As Integer
         ' Select() returns every non-deleted row whatever the grid filter shows, so the total
         ' counts hidden rows too.
