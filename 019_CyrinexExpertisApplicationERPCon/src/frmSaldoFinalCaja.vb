@@ -55,7 +55,10 @@ Partial Public Class frmSaldoFinalCaja
     End Sub
 
     Private Function CheckData() As Boolean
-        If Length(Me.NtbSaldoFinal.Value) = 0 OrElse (Me.NtbSaldoFinal.Value = 0) Then
+        If DtCaja Is Nothing OrElse DtCaja.Rows.Count = 0 Then
+            ExpertisApp.GenerateMessage("No existe la caja para la fecha indicada.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        ElseIf Length(Me.NtbSaldoFinal.Value) = 0 OrElse (Me.NtbSaldoFinal.Value = 0) Then
             ExpertisApp.GenerateMessage("El Saldo Final introducido no es válido.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         Else
