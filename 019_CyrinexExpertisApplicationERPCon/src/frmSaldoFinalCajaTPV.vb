@@ -320,17 +320,29 @@ Public Class frmSaldoFinalCajaTPV
 
         If Me.DtCaja.Rows(0).RowState = DataRowState.Modified Then
             Dim mDrFormasPago() As DataRow = CType(Me.GrdFormasPago.DataSource, DataTable).Select
+            Dim blnTarjeta As Boolean = False
+            Dim blnVale As Boolean = False
             For intContador As Integer = 0 To mDrFormasPago.Length - 1
                 Dim drFormasPago As DataRow = mDrFormasPago(intContador)
                 ' The ElseIf order means a row flagged both Tarjeta and Vale counts only as
-                ' Tarjeta. When several rows carry the same flag, the last one overwrites the
-                ' earlier ones.
+                ' Tarjeta. When several rows carry the same Tarjeta or Vale flag, their figures
+                ' are added together.
                 If CType(drFormasPago.Item("PredTarjeta"), Boolean) = True Then
-                    Me.DtCaja.Rows(0).Item("NumOperTarjeta") = drFormasPago.Item("NumOperaciones")
-                    Me.DtCaja.Rows(0).Item("ImpOperTarjeta") = drFormasPago.Item("ImpOperaciones")
+                    If Not blnTarjeta Then
+                        Me.DtCaja.Rows(0).Item("NumOperTarjeta") = 0
+                        Me.DtCaja.Rows(0).Item("ImpOperTarjeta") = 0
+                        blnTarjeta = True
+                    End If
+                    Me.DtCaja.Rows(0).Item("NumOperTarjeta") = Nz(Me.DtCaja.Rows(0).Item("NumOperTarjeta"), 0) + Nz(drFormasPago.Item("NumOperaciones"), 0)
+                    Me.DtCaja.Rows(0).Item("ImpOperTarjeta") = Nz(Me.DtCaja.Rows(0).Item("ImpOperTarjeta"), 0) + Nz(drFormasPago.Item("ImpOperaciones"), 0)
                 ElseIf CType(drFormasPago.Item("PredVale"), Boolean) = True Then
-                    Me.DtCaja.Rows(0).Item("NumOperVale") = drFormasPago.Item("NumOperaciones")
-                    Me.DtCaja.Rows(0).Item("ImpOperVale") = drFormasPago.Item("ImpOperaciones")
+                    If Not blnVale Then
+                        Me.DtCaja.Rows(0).Item("NumOperVale") = 0
+                        Me.DtCaja.Rows(0).Item("ImpOperVale") = 0
+                        blnVale = True
+                    End If
+                    Me.DtCaja.Rows(0).Item("NumOperVale") = Nz(Me.DtCaja.Rows(0).Item("NumOperVale"), 0) + Nz(drFormasPago.Item("NumOperaciones"), 0)
+                    Me.DtCaja.Rows(0).Item("ImpOperVale") = Nz(Me.DtCaja.Rows(0).Item("ImpOperVale"), 0) + Nz(drFormasPago.Item("ImpOperaciones"), 0)
                 ElseIf CType(drFormasPago.Item("PredSegunCliente"), Boolean) = True Then
                     Me.DtCaja.Rows(0).Item("NumOperSegunClie") = drFormasPago.Item("NumOperaciones")
                     Me.DtCaja.Rows(0).Item("ImpOperSegunClie") = drFormasPago.Item("ImpOperaciones")
@@ -592,6 +604,9 @@ Public Class frmSaldoFinalCajaTPV
                 Me.FocusedColumn = "NumOperaciones"
             Case Me.GrdFormasPago.Columns("ImpOperaciones").Index
                 Me.FocusedColumn = "ImpOperaciones"
+            Case Else
+                Me.GrdFormasPago.Col = Me.GrdFormasPago.Columns("NumOperaciones").Index
+                Me.FocusedColumn = "NumOperaciones"
         End Select
 
     End Sub
