@@ -233,6 +233,7 @@ Public Class frmSalidaMovCajaTPV
 
                 ' ENTER (idem aceptar) del PAD
                 With Me.btnOK
+                    If .Controls.Count = 0 Then
                     Dim lbl As New Cyrinex.Expertis.Engine.UI.Label
                     .Controls.Add(lbl)
                     lbl.Text = .ToolTipText
@@ -242,6 +243,7 @@ Public Class frmSalidaMovCajaTPV
                     lbl.Location = New Point((.Width / 2) - (lbl.Width / 2), (.Height / 2) - (lbl.Height / 2))
 
                     lbl.BringToFront()
+                    End If
                 End With
 
                 ' The grid gets a single label however often KeyDown repeats.
@@ -287,18 +289,23 @@ Public Class frmSalidaMovCajaTPV
             ' Quitamos las etiquetas en los botones
             For Each objCtrl As System.Windows.Forms.Control In Me.PnlButtons.Controls
                 If TypeOf objCtrl Is Cyrinex.Expertis.Engine.UI.Button Then
-                    ' Clear removes every child control, so these buttons must not hold children
+                    ' Every child control is disposed, so these buttons must not hold children
                     ' of their own.
-                    If objCtrl.Controls.Count > 0 Then objCtrl.Controls.Clear()
+                    Do While objCtrl.Controls.Count > 0
+                        Me.DisposeLabel(objCtrl.Controls(0))
+                    Loop
                 End If
             Next
-            If Me.btnOK.Controls.Count > 0 Then Me.btnOK.Controls.Clear()
+            Do While Me.btnOK.Controls.Count > 0
+                Me.DisposeLabel(Me.btnOK.Controls(0))
+            Loop
 
             ' Quitamos la etiqueta de la rejilla
             If Me.GrdMovCaja.Controls.Count > 0 Then
                 For Each objCtrl As System.Windows.Forms.Control In Me.GrdMovCaja.Controls
                     If TypeOf objCtrl Is Cyrinex.Expertis.Engine.UI.Label Then
                         Me.GrdMovCaja.Controls.Remove(objCtrl)
+                        Me.DisposeLabel(objCtrl)
                         ' Exit For is required, because removing from the collection while
                         ' enumerating it would throw.
                         Exit For
@@ -443,6 +450,11 @@ Public Class frmSalidaMovCajaTPV
     End Sub
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+    End Sub
+    Private Sub DisposeLabel(ByVal lbl As System.Windows.Forms.Control)
+        Dim fnt As Font = lbl.Font
+        lbl.Dispose()
+        If Not fnt Is Nothing Then fnt.Dispose()
     End Sub
 
 #End Region
