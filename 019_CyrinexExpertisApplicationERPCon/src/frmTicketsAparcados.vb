@@ -65,6 +65,14 @@ Public Class frmTicketsAparcados
                     If CType(ctrl, Cyrinex.Expertis.Engine.UI.Button).Controls.Count > 0 Then
                         ' This clears every child control of the button, not just the shortcut
                         ' label.
+                        Dim i As Integer
+                        For i = CType(ctrl, Cyrinex.Expertis.Engine.UI.Button).Controls.Count - 1 To 0 Step -1
+                            Dim child As Control = CType(ctrl, Cyrinex.Expertis.Engine.UI.Button).Controls(i)
+                            Dim fnt As Font = Nothing
+                            If TypeOf (child) Is Cyrinex.Expertis.Engine.UI.Label AndAlso Not child.Font Is ctrl.Font Then fnt = child.Font
+                            child.Dispose()
+                            If Not fnt Is Nothing Then fnt.Dispose()
+                        Next
                         CType(ctrl, Cyrinex.Expertis.Engine.UI.Button).Controls.Clear()
                     End If
                 End If
