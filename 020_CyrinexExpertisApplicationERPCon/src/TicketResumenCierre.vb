@@ -94,17 +94,17 @@ Public Class TicketResumenCierre
         Dim dr As DataRow
         For Each dr In dtResumen.Select
             ' The description is cut to 18 characters and spaces pad the line to 40. With
-            ' "EFECTIVO" (8) and "1,234.50" (8), 24 spaces are added. The amount is cut to 8
-            ' characters, so only amounts up to 9,999.99 in this format print whole.
+            ' "EFECTIVO" (8) and "1,234.50" (8), 24 spaces are added. The amount is printed
+            ' whole.
             ' Separators follow the current culture.
-            sb.AppendLine(Left(dr.Item("DescFormaPago"), 18) & Space(MaxCharLineas - (Left(dr.Item("DescFormaPago"), 18).Length + Format(dr.Item("Importe"), "#,0.00").Length)) & Left(Format(dr.Item("Importe"), "#,0.00"), 8))
+            sb.AppendLine(Left(dr.Item("DescFormaPago"), 18) & Space(MaxCharLineas - (Left(dr.Item("DescFormaPago"), 18).Length + Format(dr.Item("Importe"), "#,0.00").Length)) & Format(dr.Item("Importe"), "#,0.00"))
             ' This running total of the listed rows is what RESUMEN TOTAL prints.
             ImporteTotal += dr.Item("Importe")
         Next
         sb.AppendLine("                                        ")
         ' 15 is the length of "RESUMEN TOTAL: ". A total of "12,000.00" (9) gets 16 spaces
-        ' before its first 8 characters.
-        sb.AppendLine("RESUMEN TOTAL: " & Space(MaxCharLineas - (15 + Format(ImporteTotal, "#,0.00").Length)) & Left(Format(ImporteTotal, "#,0.00"), 8))
+        ' before it.
+        sb.AppendLine("RESUMEN TOTAL: " & Space(MaxCharLineas - (15 + Format(ImporteTotal, "#,0.00").Length)) & Format(ImporteTotal, "#,0.00"))
         sb.AppendLine("----------------------------------------")
 
         Dim fTokens3 As New Cyrinex.Expertis.Engine.Filter
@@ -158,6 +158,7 @@ Public Class TicketResumenCierre
         ' each run to the end of an existing file. Encoding.Default is the system ANSI code
         ' page.
         Dim sw As New System.IO.StreamWriter(StrFile & ".txt", True, System.Text.Encoding.Default)
+        Try
         Dim MaxCharLineas As Integer = 40
 
         sw.WriteLine()
@@ -223,11 +224,11 @@ Public Class TicketResumenCierre
         Dim ImporteTotal As Double = 0
         Dim dr As DataRow
         For Each dr In dtResumen.Select
-            sw.WriteLine(Left(dr.Item("DescFormaPago"), 18) & Space(MaxCharLineas - (Left(dr.Item("DescFormaPago"), 18).Length + Format(dr.Item("Importe"), "#,0.00").Length)) & Left(Format(dr.Item("Importe"), "#,0.00"), 8))
+            sw.WriteLine(Left(dr.Item("DescFormaPago"), 18) & Space(MaxCharLineas - (Left(dr.Item("DescFormaPago"), 18).Length + Format(dr.Item("Importe"), "#,0.00").Length)) & Format(dr.Item("Importe"), "#,0.00"))
             ImporteTotal += dr.Item("Importe")
         Next
         sw.WriteLine("                                        ")
-        sw.WriteLine("RESUMEN TOTAL: " & Space(MaxCharLineas - (15 + Format(ImporteTotal, "#,0.00").Length)) & Left(Format(ImporteTotal, "#,0.00"), 8))
+        sw.WriteLine("RESUMEN TOTAL: " & Space(MaxCharLineas - (15 + Format(ImporteTotal, "#,0.00").Length)) & Format(ImporteTotal, "#,0.00"))
         sw.WriteLine("----------------------------------------")
 
         Dim fTokens3 As New Cyrinex.Expertis.Engine.Filter
@@ -267,7 +268,9 @@ Public Class TicketResumenCierre
         sw.WriteLine()
         sw.WriteLine()
         sw.WriteLine()
-        ' Nothing is written to disk for certain until the writer is closed here.
-        sw.Close()
+        Finally
+            ' Nothing is written to disk for certain until the writer is closed here.
+            sw.Close()
+        End Try
     End Sub
 End Class
