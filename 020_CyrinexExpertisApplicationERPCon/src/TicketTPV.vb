@@ -157,7 +157,7 @@ Public Class TicketTPV
         ' The second argument True makes this append, so each call adds one more receipt to
         ' the end of StrFile plus ".txt" and creates the file if it does not exist. Text is
         ' written in the system's default ANSI code page.
-        Dim impresora As New StreamWriter(StrFile & ".txt", True, Encoding.Default)
+        Using impresora As New StreamWriter(StrFile & ".txt", True, Encoding.Default)
         impresora.WriteLine()
         ' The layout below repeats ImprimirOPOS line for line, except for the points noted
         ' where they differ.
@@ -271,6 +271,7 @@ Public Class TicketTPV
         impresora.WriteLine()
         impresora.WriteLine()
         impresora.Close()
+        End Using
 
     End Sub
 #Enable Warning BC42301 ' Falta una etiqueta XML para la variable de comentario documentado "StrFile".
