@@ -63,7 +63,7 @@ Public Class TicketTPVRegalo
     Public Shared Sub ImprimirTXT(ByVal strfile As String, ByVal data As InfoImprimirTicket)
         ' Appends to strfile plus ".txt" in the system's default ANSI code page and creates
         ' the file if needed. Each call adds one gift receipt to the end of the file.
-        Dim impresora As New StreamWriter(strfile & ".txt", True, Encoding.Default)
+        Using impresora As New StreamWriter(strfile & ".txt", True, Encoding.Default)
         Dim Linea As DataRow
 
         impresora.WriteLine()
@@ -102,6 +102,7 @@ Public Class TicketTPVRegalo
         impresora.WriteLine()
         impresora.WriteLine()
         impresora.Close()
+        End Using
 
     End Sub
 #Enable Warning BC42301 ' Falta una etiqueta XML para la variable de comentario documentado "strfile".
