@@ -61,6 +61,7 @@ Public Class TicketTPVVale
         ' The slip is appended to the file, and the file is created if missing. ".txt" is always
         ' added to the given name, and text is written in the system ANSI code page.
         Dim sw As New System.IO.StreamWriter(StrFile & ".txt", True, System.Text.Encoding.Default)
+        Try
 
         sw.WriteLine()
         sw.WriteLine(String.Format("{0,-23}", data.TicketTPV.Rows(0)("DescEmpresa"), 23))
@@ -101,6 +102,8 @@ Public Class TicketTPVVale
         sw.WriteLine()
         sw.WriteLine()
         sw.WriteLine()
-        sw.Close()
+        Finally
+            sw.Close()
+        End Try
     End Sub
 End Class
