@@ -181,7 +181,7 @@ Public Class CIDedicacion
     Private Sub CIDedicacion_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
         Dim d As Business.ControlPresencia.ControlPresencia.DataGetDedicacion
         If Me.CheckFilters() Then
-            e.Filter.Add("IDOperario", FilterOperator.Equal, Me.advIDOperario.Value)
+            If Length(Me.advIDOperario.Value) > 0 Then e.Filter.Add("IDOperario", FilterOperator.Equal, Me.advIDOperario.Value)
             ' The detail data is loaded one day wider on each side so night shifts crossing either
             ' edge of the range are complete. Example: a range of the 1st to the 31st loads from
             ' the last day of the previous month to the 1st of the next. The selected row's filter
