@@ -37,13 +37,9 @@ Public Class CIControlPresencia
     End Sub
 
     Public Overrides Sub UpdateData(Optional ByVal endCurrentEdit As Boolean = True)
-        ' Save errors are only shown as a message and never rethrown, so the grid reloads even
-        ' after a failed save.
-        Try
-            MyBase.UpdateData(endCurrentEdit)
-        Catch ex As Exception
-            Engine.UI.ExpertisApp.GenerateMessage(ex.Message)
-        End Try
+        ' Save errors reach the caller, which shows them, so the grid reloads only after a
+        ' successful save.
+        MyBase.UpdateData(endCurrentEdit)
         'Para que se refresque la grilla y coja otra vez los datos despues de hacer un UpdateData del dataset
         ExecuteQuery.InvokeOnClick()
     End Sub
