@@ -66,7 +66,7 @@ Public Class MntoControlPresenciaPIN
                     BtnListadoAusencias.Visible = False
                     BtnTecladoAusencias.Visible = False
 
-                    frmMessages.ShowText("EL PIN INTRODUCIDO NO EXISTE...")
+                    If MBlnCancel Then frmMessages.ShowText("EL PIN INTRODUCIDO NO EXISTE...")
 
                     MBlnCancel = False
                 End If
@@ -109,8 +109,8 @@ Public Class MntoControlPresenciaPIN
                 End If
             Else
                 MBlnCancel = True
-                frmMessages.ShowText("EL PIN INTRODUCIDO NO EXISTE...")
                 TxtOperario.Text = String.Empty
+                If MBlnCancel Then frmMessages.ShowText("EL PIN INTRODUCIDO NO EXISTE...")
                 MBlnCancel = False
             End If
         End If
