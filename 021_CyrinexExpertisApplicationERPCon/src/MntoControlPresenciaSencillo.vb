@@ -19,6 +19,7 @@ Public Class MntoControlPresenciaSencillo
     Dim MDtOperarios As DataTable
     Dim MDescOperario As String
     Dim MBlnLoad As Boolean
+    Dim MBlnFuentes As Boolean
 
 #Region " Métodos "
 
@@ -31,6 +32,9 @@ Public Class MntoControlPresenciaSencillo
     End Sub
 
     Private Sub MntoControlPresenciaLibreria_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+
+        If MBlnFuentes Then Exit Sub
+        MBlnFuentes = True
 
         Dim fLabel As New System.Drawing.Font("Verdana", 22, Drawing.FontStyle.Bold)
         LblHora.Font = fLabel
@@ -60,7 +64,7 @@ Public Class MntoControlPresenciaSencillo
     ''' </summary>
     Private Sub BtnTeclado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTeclado.Click
 
-        Dim FrmTecladoT As New ControlPresencia.frmTeclado
+        Using FrmTecladoT As New ControlPresencia.frmTeclado
         FrmTecladoT.FrmDato.Text = "Operario"
 
         FrmTecladoT.ModoHora = False
@@ -72,6 +76,7 @@ Public Class MntoControlPresenciaSencillo
             TxtOperario.Text = FrmTecladoT.Codigo
             BtnAceptar.PerformClick()
         End If
+        End Using
 
     End Sub
 
