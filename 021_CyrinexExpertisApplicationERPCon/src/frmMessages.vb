@@ -52,6 +52,9 @@ Public Class frmMessages
 
         e.Graphics.DrawString(Traslate(mText), fontText, Brushes.Black, layoutRect, textStringFormat)
 
+        fontText.Dispose()
+        textStringFormat.Dispose()
+
     End Sub
 
 End Class
