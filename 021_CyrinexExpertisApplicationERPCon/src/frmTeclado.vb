@@ -14,6 +14,8 @@ Public Class frmTeclado
     ''' formatted, so each event first puts the raw digits back into the box.
     ''' </summary>
     Private MStrCodigoHora As String
+    Private MFntCodigo As Font
+    Private MFntAcciones As Font
 #End Region
 
 #Region "Propiedades"
@@ -43,7 +45,12 @@ Public Class frmTeclado
         Dim objFont As Font
         Dim objControl As Control
 
-        objFont = New Font("Verdana", 20, FontStyle.Bold)
+        If MFntCodigo Is Nothing Then
+            MFntCodigo = New Font("Verdana", 20, FontStyle.Bold)
+            MFntAcciones = New Font("Verdana", 16, FontStyle.Bold)
+        End If
+
+        objFont = MFntCodigo
         Me.TxtCodigo.Font = objFont
         For Each objControl In Me.PnlButtons.Controls
             objControl.Font = objFont
@@ -51,11 +58,22 @@ Public Class frmTeclado
 
         ' This runs after the loop so that Aceptar and Cancelar, which the loop also sets to size
         ' 20, end up at the smaller size.
-        objFont = New Font("Verdana", 16, FontStyle.Bold)
+        objFont = MFntAcciones
         Me.LblAceptar.Font = objFont
         Me.LblCancelar.Font = objFont
 
         Me.TxtCodigo.Dock = DockStyle.Fill
+    End Sub
+
+    Private Sub frmTeclado_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If MFntCodigo IsNot Nothing Then
+            MFntCodigo.Dispose()
+            MFntCodigo = Nothing
+        End If
+        If MFntAcciones IsNot Nothing Then
+            MFntAcciones.Dispose()
+            MFntAcciones = Nothing
+        End If
     End Sub
 
     Private Sub frmTeclado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
