@@ -60,13 +60,28 @@ Public Class CtrlLogo
             blnOK = ComprobarTamañoFichero(strFichero)
             If blnOK Then
                 frmDialog.Dispose()
-                imgBitMapLogo = New Bitmap(strFichero)
+                Try
+                    Using bmpFichero As New Bitmap(strFichero)
+                        imgBitMapLogo = New Bitmap(bmpFichero)
+                    End Using
+                Catch ex As ArgumentException
+                    ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Exit Sub
+                End Try
+                Dim imgAnterior As Image = PictureLogo.Image
                 PictureLogo.Image = imgBitMapLogo
+                If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
                 PictureLogo.SizeMode = PictureBoxSizeMode.StretchImage
                 BtnDelLogo.Enabled = True
                 ' The placeholder label fills the control and sits in front of the picture, so it
                 ' must be removed by name or the new logo stays hidden.
-                If Me.Controls.ContainsKey("LblNoImage") Then Me.Controls.RemoveByKey("LblNoImage")
+                If Me.Controls.ContainsKey("LblNoImage") Then
+                    Dim ctlNoImage As Control = Me.Controls("LblNoImage")
+                    Dim fntNoImage As Font = ctlNoImage.Font
+                    Me.Controls.RemoveByKey("LblNoImage")
+                    ctlNoImage.Dispose()
+                    fntNoImage.Dispose()
+                End If
                 ' Raised only after the picture is set, so a handler reading ImageLogo gets the
                 ' new image; Tag identifies which logo this control holds.
                 RaiseEvent SalvarLogo(Me.Tag, False)
@@ -82,7 +97,9 @@ Public Class CtrlLogo
             .GenerateMessage("¿Desea quitar la imagen actual del:|?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
             Me.LblTitle.Text) = Windows.Forms.DialogResult.Yes
         If blnOK Then
+            Dim imgAnterior As Image = PictureLogo.Image
             PictureLogo.Image = Nothing
+            If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             BtnDelLogo.Enabled = False
             ConstruirNoImage()
             ' The picture is already cleared here, so a handler reading ImageLogo gets Nothing.
@@ -149,6 +166,7 @@ Public Class CtrlLogo
             frmVisorLogo = New frmLogo()
             frmVisorLogo.PicLogo.Image = PictureLogo.Image
             frmVisorLogo.ShowDialog()
+            frmVisorLogo.Dispose()
         End If
     End Sub
 
