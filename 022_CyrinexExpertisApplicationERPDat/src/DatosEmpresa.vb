@@ -133,8 +133,9 @@ Public Class DatosEmpresa
     End Sub
 
     Private Sub AccionCambiarFondo()
-        Dim FrmFondo As New FrmSelFondoExp
-        FrmFondo.ShowDialog()
+        Using FrmFondo As New FrmSelFondoExp
+            FrmFondo.ShowDialog()
+        End Using
     End Sub
 
     Private Sub DatosEmpresa_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
@@ -180,10 +181,10 @@ Public Class DatosEmpresa
         bren.Update(Subdata)
 
         If MBlnCambioLogo Then
-            ' Cleared before the update, so a failed save does not retry the logos on the next
-            ' save.
-            MBlnCambioLogo = False
+            ' Cleared only after the update succeeds, so a failed save retries the logos on the
+            ' next save.
             DtLogos = bren.Update(DtLogos)
+            MBlnCambioLogo = False
         End If
 
         RecordsState = RecordsState.Normal
