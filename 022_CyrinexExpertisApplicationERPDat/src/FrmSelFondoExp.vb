@@ -103,7 +103,7 @@ Public Class FrmSelFondoExp
                 MStrNomImage = String.Empty
                 MBlnCambio = True
                 Me.BtnGuardar.Enabled = False
-                Me.BtnQuitar.Enabled = True
+                Me.BtnQuitar.Enabled = PicFondo.Image IsNot Nothing
             Else
                 GenerateMessage("Ocurrió un problema al intentar guardar la imagen. Inténtelo mas tarde.", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -127,7 +127,9 @@ Public Class FrmSelFondoExp
             MStrNomImage = strNombInc
             dlgImagen.Dispose()
             MBmpAux = New Bitmap(dlgImagen.FileName)
+            Dim imgAnterior As Image = PicFondo.Image
             PicFondo.Image = CType(MBmpAux, System.Drawing.Image)
+            If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             PicFondo.SizeMode = PictureBoxSizeMode.StretchImage
             Me.BtnGuardar.Enabled = True
             Me.BtnQuitar.Enabled = True
@@ -143,7 +145,9 @@ Public Class FrmSelFondoExp
     ''' </summary>
     Private Sub BtnQuitar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnQuitar.Click
         MStrNomImage = String.Empty
+        Dim imgAnterior As Image = PicFondo.Image
         PicFondo.Image = Nothing
+        If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
         Me.BtnQuitar.Enabled = False
         Me.BtnGuardar.Enabled = True
         LoadNoImage()
