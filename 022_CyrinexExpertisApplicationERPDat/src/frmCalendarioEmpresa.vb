@@ -111,7 +111,7 @@ Public Class frmCalendarioEmpresa
     End Sub
     Private Sub ExportarCentro()
 
-        Dim FrmExportC As New frmExportarACentros
+        Using FrmExportC As New frmExportarACentros
         FrmExportC.AñoCalendario = Calendar.MonthYear
         If FrmExportC.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             Dim CentroDesde As String
@@ -161,6 +161,7 @@ Public Class frmCalendarioEmpresa
         Else
             ExpertisApp.GenerateMessage("Proceso Cancelado")
         End If
+        End Using
     End Sub
     ''' <summary>
     ''' Runs on behalf of FrmProgresoProceso and hands the export parameters to
@@ -172,7 +173,7 @@ Public Class frmCalendarioEmpresa
 
     Private Sub ExportarOperario()
 
-        Dim FrmExportO As New frmExportarAOperarios
+        Using FrmExportO As New frmExportarAOperarios
         FrmExportO.AñoCalendario = Calendar.MonthYear
         If FrmExportO.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             Dim OperarioDesde As String
@@ -223,6 +224,7 @@ Public Class frmCalendarioEmpresa
         Else
             ExpertisApp.GenerateMessage("Proceso cancelado.")
         End If
+        End Using
 
     End Sub
     ''' <summary>
