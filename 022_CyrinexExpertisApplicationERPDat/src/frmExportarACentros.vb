@@ -72,6 +72,7 @@ Public Class frmExportarACentros
                         drNew("IDSeccion") = DrCodigo("IDSeccion")
                         Dim dtDescSec As DataTable
                         dtDescSec = (New DataEngine).Filter("tbMaestroSeccion", New FilterItem("IDSeccion", FilterOperator.Equal, DrCodigo("IDSeccion")), Nothing, Nothing, False, False)
+                        DescSec = String.Empty
                         If Not (dtDescSec Is Nothing OrElse dtDescSec.Rows.Count <= 0) Then
                             DescSec = dtDescSec.Rows(0)("DescSeccion") & String.Empty
                         End If
