@@ -100,6 +100,7 @@ Public Class frmExportarAOperarios
                     StrCacheCat = dr("IDCategoria")
                     drNew = dtNew.NewRow
                     drNew("IDCategoria") = dr("IDCategoria")
+                    StrCacheCatDesc = String.Empty
                     dtCat = tbCategoria.SelOnPrimaryKey(dr("IDCategoria"))
                     If Not dtCat Is Nothing AndAlso dtCat.Rows.Count > 0 Then _
                         StrCacheCatDesc = dtCat.Rows(0)("DescCategoria") & String.Empty
@@ -140,6 +141,7 @@ Public Class frmExportarAOperarios
                     StrCacheOf = dr("IDOficio")
                     drNew = dtNew.NewRow
                     drNew("IDOficio") = dr("IDOficio")
+                    StrCacheOfDesc = String.Empty
                     dtOf = tbOficio.SelOnPrimaryKey(dr("IDOficio"))
                     If Not dtOf Is Nothing AndAlso dtOf.Rows.Count > 0 Then _
                         StrCacheOfDesc = dtOf.Rows(0)("DescOficio") & String.Empty
