@@ -22,6 +22,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             Lista.ShowDialog()
             mblnTieneAnalitica = Lista.mblnTieneAnalitica 'BugID 20120619-0218
             blnCancel = Lista.mblnCancel
+            Lista.Dispose()
         End Sub
     End Class
 End Namespace
