@@ -46,7 +46,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 End If
               Next drPredeterminado
 
-              If Len(f.Count) > 0 Then
+              If f.Count > 0 Then
                 fPredeterminado.Add(New StringFilterItem("IDEjercicio", DiarioContableGeneral.mstrEjercicioActual))
                 fPredeterminado.Add(f)
                 dtAnalitica = New DataEngine().Filter("vFrmAsientoPredefinidoAnalitica", fPredeterminado)
@@ -346,7 +346,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             ' Pressing + in the debit column moves the amount to the credit side and marks the
             ' line as H.
             If e.KeyData = Keys.Add OrElse e.KeyData = Keys.Oemplus Then
-              dblImporte = xRound(Nz(Me.Grid.GetValue(strColDebe), 0), mlngDecimalesA)
+              dblImporte = xRound(Nz(Me.Grid.GetValue(strColDebe), 0), If(strColDebe = "ImpDebeB", mlngDecimalesB, mlngDecimalesA))
               Me.Grid.SetValue(strColHaber, dblImporte)
               Me.Grid.SetValue(strColDebe, 0)
               Me.Grid.SetValue("DH", "H")
