@@ -392,6 +392,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                                         Grid.SetValue("NumeroTexto", MIntNumNota)
                                     End If
                                 End If
+                                objNotas.Dispose()
                         End Select
                     End If
                 End If
