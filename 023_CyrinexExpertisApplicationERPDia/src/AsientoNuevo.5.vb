@@ -366,7 +366,7 @@ Partial Public Class AsientoNuevo
             Dim omerResult As EnumerableRowCollection(Of DataRow)
             ' This flags rows whose Divisa is False but that carry an IDMoneda. A single such row
             ' stops the save.
-            omerResult = From oRow As DataRow In Me.Asientos Where (Not (oRow("Divisa")) AndAlso (Not oRow("IDMoneda") Is Nothing AndAlso CStr(oRow("IDMoneda")) <> String.Empty))
+            omerResult = From oRow As DataRow In Me.Asientos Where (Not (oRow("Divisa")) AndAlso (Not oRow.IsNull("IDMoneda") AndAlso CStr(oRow("IDMoneda")) <> String.Empty))
             If omerResult.AsDataView().Count > 0 Then
                 ValidarCambiosDivisa = False
                 ExpertisApp.GenerateMessage("Existen cuentas de Divisa sin Datos de Divisa.", MessageBoxButtons.OK, MessageBoxIcon.Information)
