@@ -46,10 +46,13 @@ Partial Public Class AsientoNuevo
 
         Dim rwv As DataRowView
         Dim rw As DataRow
+        Dim blnHayApuntes As Boolean = False
         For Each rwv In mSimulacion.Asientos.DefaultView
+            f.Add(New NumberFilterItem("IDApunte", rwv.Row("IDApunte")))
+            blnHayApuntes = True
             rwv.Row.Delete()
         Next rwv
-        If mblnAnalitica Then
+        If mblnAnalitica AndAlso blnHayApuntes Then
 
             mSimulacion.Analitica.DefaultView.RowFilter = f.Compose(New AdoFilterComposer)
             For Each rwv In mSimulacion.Analitica.DefaultView
@@ -70,7 +73,7 @@ Partial Public Class AsientoNuevo
                     Dim mstrFilter = mf.Compose(New AdoFilterComposer)
                     Dim rws() As DataRow = mSimulacion.Asientos.Select(mstrFilter)
                     If Not rws Is Nothing AndAlso rws.Length > 0 Then
-                        mSimulacion.Asientos.ImportRow(rws(0))
+                        mSimulacion.Asientos.ImportRow(rw)
                     Else
                         mSimulacion.Asientos.Rows.Add(rw.ItemArray)
                     End If
