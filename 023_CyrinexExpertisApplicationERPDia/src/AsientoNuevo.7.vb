@@ -213,9 +213,9 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     stringConnection = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & filePath & ";Extended Properties=Excel 12.0 Xml;"
                 End If
                 Dim oCnx As New OleDbConnection(stringConnection)
-                oCnx.Open()
                 Dim oDs As New DataSet
                 Try
+                    oCnx.Open()
                     ' The workbook must contain a sheet named DiarioContable.
                     Dim oCmd As New OleDbCommand("SELECT * FROM [" & "DiarioContable" & "$]", oCnx)
 
