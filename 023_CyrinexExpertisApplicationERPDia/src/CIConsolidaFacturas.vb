@@ -82,6 +82,7 @@ Public Class CIConsolidaFacturas
     Private Sub AccionCargarFacturas()
         Dim dtFacturas As DataTable
         Cursor = Cursors.WaitCursor
+        Try
         dtFacturas = ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf ConsolidaFactInterEmpresa.GetFactConsolidacion, Me.AdvEjercicio.Value)
         Grid.DataSource = dtFacturas
 
@@ -98,7 +99,9 @@ Public Class CIConsolidaFacturas
             Grid.DataSource = dv
         End If
 
+        Finally
         Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -159,6 +162,7 @@ Public Class CIConsolidaFacturas
                     frm.SoloLectura = True
                     frm.CrearObservaciones = False
                     frm.ShowDialog()
+                    frm.Dispose()
                 End If
         End Select
     End Sub
