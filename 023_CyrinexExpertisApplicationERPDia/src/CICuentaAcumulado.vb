@@ -351,7 +351,7 @@ Public Class CICuentaAcumulado
     End Sub
 
     Private Sub AdvCuenta_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles AdvCuenta.Validating
-        If Length(Me.AdvCuenta.Text) > 0 Then
+        If Length(Me.AdvCuenta.Text) > 0 AndAlso Not Me.AdvIDEjercicio.SelectedRow() Is Nothing Then
             ' This needs a selected year row. DigitosAuxiliar of that year is passed to
             ' PuntoPorCero.
             Me.AdvCuenta.Text = PuntoPorCero(Me.AdvCuenta.Text, CInt(Me.AdvIDEjercicio.SelectedRow()("DigitosAuxiliar")), CStr(Me.AdvIDEjercicio.Value))
