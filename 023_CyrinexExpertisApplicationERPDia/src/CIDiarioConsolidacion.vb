@@ -162,18 +162,17 @@ Public Class CIDiarioConsolidacion
                 ' A Guid set to Nothing is Guid.Empty, so "no selection" and an empty Guid both
                 ' skip the company condition below.
                 Dim aux2 As Guid = Nothing
-                If Not FwiEmpresaConsolidacion.Value Is Nothing Then
+                If Not FwiEmpresaConsolidacion.Value Is Nothing AndAlso Not IsDBNull(FwiEmpresaConsolidacion.Value) Then
                     aux2 = CType(FwiEmpresaConsolidacion.Value, Guid)
                 End If
                 If Not aux2.Equals(Guid.Empty) Then
                     fil1.Add(New GuidFilterItem("IDBBDDConsolidacion", FilterOperator.Equal, FwiEmpresaConsolidacion.Value))
+                    ' This nested filter is added only when a company is selected.
+                    Dim fNull As New Filter
+                    fNull.Add(New IsNullFilterItem("IDBBDDConsolidacion"))
+                    fNull.Add(New StringFilterItem("IDEmpresaConsolidacion", FilterOperator.Equal, FwiEmpresaConsolidacion.Text))
+                    fil1.Add(fNull)
                 End If
-                ' This nested filter is added even when no company is selected. In that case it
-                ' compares IDEmpresaConsolidacion with the empty combo text.
-                Dim fNull As New Filter
-                fNull.Add(New IsNullFilterItem("IDBBDDConsolidacion"))
-                fNull.Add(New StringFilterItem("IDEmpresaConsolidacion", FilterOperator.Equal, FwiEmpresaConsolidacion.Text))
-                fil1.Add(fNull)
 
                 e.Filter.Add(fil1)
                 ' The fiscal year condition is added on every path that runs the query, including
