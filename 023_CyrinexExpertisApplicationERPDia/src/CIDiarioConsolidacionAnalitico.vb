@@ -49,12 +49,15 @@ Public Class CIDiarioConsolidacionAnalitico
                 ' combo's displayed text. The inner Filter ANDs those two conditions, and this
                 ' outer one ORs them with the first.
                 Dim vFilterGrupoEmpresaConsolidacion As New Filter(FilterUnionOperator.Or)
+                If Not IsDBNull(Me.cboEmpresaConsolidacion.Value) _
+                        AndAlso Not CType(Me.cboEmpresaConsolidacion.Value, Guid).Equals(Guid.Empty) Then
                 vFilterGrupoEmpresaConsolidacion.Add(New GuidFilterItem("IDBBDDConsolidacion", FilterOperator.Equal, Me.cboEmpresaConsolidacion.Value))
                 Dim vFilterEmpresaConsolidacion As New Filter
                 vFilterEmpresaConsolidacion.Add(New IsNullFilterItem("IDBBDDConsolidacion"))
                 vFilterEmpresaConsolidacion.Add(New StringFilterItem("IDEmpresaConsolidacion", FilterOperator.Equal, Me.cboEmpresaConsolidacion.Text))
                 vFilterGrupoEmpresaConsolidacion.Add(vFilterEmpresaConsolidacion)
                 e.Filter.Add(vFilterGrupoEmpresaConsolidacion)
+                End If
                 e.Filter.Add("IDEjercicioConsolidacion", FilterOperator.Equal, Me.cboEjercicioConsolidacion.Value, FilterType.String)
                 e.Filter.Add("IDObra", FilterOperator.Equal, Me.advIDObra.Value, FilterType.Numeric)
                 e.Filter.Add("IDCentroCoste", FilterOperator.GreaterThanOrEqual, Me.advCentroDesde.Text, FilterType.String)
