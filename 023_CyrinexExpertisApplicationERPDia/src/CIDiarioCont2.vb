@@ -134,6 +134,7 @@ Partial Public Class CIDiarioCont
                             Dim tx As New FrmComentariosAsientos
                             tx.IDApunte = CInt(Grid.GetValue("IDApunte"))
                             tx.ShowDialog()
+                            tx.Dispose()
                     End Select
                 End If
 
@@ -245,6 +246,7 @@ Partial Public Class CIDiarioCont
     Private Sub AltaDocumentosGD()
         Dim dt As DataTable = CType(Me.Grid.DataSource, System.Data.DataTable).Clone()
         Dim dr() As DataRow = CType(Me.Grid.DataSource, System.Data.DataTable).Select("IDApunte = '" & Me.Grid.GetValue("IDApunte") & "'")
+        If dr.Length = 0 Then Exit Sub
         dt.Rows.Add(dr(0).ItemArray)
         Dim oAlta As New Cyrinex.Expertis.Application.ERP.GlobalActions.ClsAltaDocumentosGD
         oAlta.AltaDocumentos("DiarioContable", dt)
@@ -257,6 +259,7 @@ Partial Public Class CIDiarioCont
     Private Sub DocumentosRelacionadosGD()
         Dim dt As DataTable = CType(Me.Grid.DataSource, System.Data.DataTable).Clone()
         Dim dr() As DataRow = CType(Me.Grid.DataSource, System.Data.DataTable).Select("IDApunte = '" & Me.Grid.GetValue("IDApunte") & "'")
+        If dr.Length = 0 Then Exit Sub
         dt.Rows.Add(dr(0).ItemArray)
         Dim oDocusRelacionadosGD As New Cyrinex.Expertis.Application.ERP.GlobalActions.clsDocusRelacionadosGD
         oDocusRelacionadosGD.DocumentosRelacionados("DiarioContable", dt)
@@ -268,6 +271,7 @@ Partial Public Class CIDiarioCont
     Private Sub VincularDocumentosGD()
         Dim dt As DataTable = CType(Me.Grid.DataSource, System.Data.DataTable).Clone()
         Dim dr() As DataRow = CType(Me.Grid.DataSource, System.Data.DataTable).Select("IDApunte = '" & Me.Grid.GetValue("IDApunte") & "'")
+        If dr.Length = 0 Then Exit Sub
         dt.Rows.Add(dr(0).ItemArray)
         Dim oVinculaDocumentosGD As New Cyrinex.Expertis.Application.ERP.GlobalActions.clsVinculaDocumentoGD
         oVinculaDocumentosGD.VinculaDocumentos("DiarioContable", dt)
