@@ -155,6 +155,7 @@ Partial Public Class CIDiarioContBase
                                 End If
                             End If
                         End With
+                        frm.Dispose()
 
                     Else
                         e.Cancel = True
@@ -176,6 +177,7 @@ Partial Public Class CIDiarioContBase
                                 e.Cancel = True
                                 Dim miInf As New Engine.UI.Report("LEXTRACNIIF")
                                 miInf.DataSource = .DataSourceReport
+                                mdtReport = .DataSourceReport.Copy()
                                 For Each Formula As Engine.ReportDesignObjects.Formula In e.Formulas
                                     miInf.Formulas(Formula.Name).Text = Formula.Text
                                 Next
@@ -236,6 +238,11 @@ Partial Public Class CIDiarioContBase
             e.Cancel = True
             ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If Not frmBalance Is Nothing Then frmBalance.Dispose()
+            If Not frmDiario Is Nothing Then frmDiario.Dispose()
+            If Not frmExt Is Nothing Then frmExt.Dispose()
+            If Not frmCuenta Is Nothing Then frmCuenta.Dispose()
+            If Not frmSumas Is Nothing Then frmSumas.Dispose()
             frmBalance = Nothing
             frmDiario = Nothing
             frmExt = Nothing
