@@ -48,8 +48,6 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End Sub
 
         Protected Overridable Sub ModificarAsientoGrid()
-            ' Set before opening so that FrmActionClosed sees it when the editor is disposed.
-            Me.mblnModificandoAsiento = True
             ' Abrimos el asiento en MASINUE, según tipo de Asiento....
             Dim hstParam As New Hashtable
 
@@ -60,6 +58,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             ' Any open MASINUE is closed first, so only one editor exists and it always starts
             ' with these parameters.
             If ExpertisApp.IsFormOpen("MASINUE") = True Then ExpertisApp.CloseForm("MASINUE")
+            ' Set before opening so that FrmActionClosed sees it when the editor is disposed.
+            Me.mblnModificandoAsiento = True
             Dim frm As Form = ExpertisApp.OpenForm("MASINUE", Nothing, hstParam, Me)
             ' Disposal of the editor triggers the list refresh.
             AddHandler frm.Disposed, AddressOf FrmActionClosed
