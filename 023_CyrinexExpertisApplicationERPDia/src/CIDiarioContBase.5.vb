@@ -84,6 +84,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                         ExpertisApp.GenerateMessage("El Ejercicio Contable {0} no existe.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, mstrEjercicioActual)
                     End If
                 End If
+                frmAsientoReg.Dispose()
 
             Else
                 ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Information, Quoted(mstrEjercicioActual))
@@ -149,6 +150,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     If bOK Then
                         Me.Execute()
                     End If
+                    frmAsientoCierre.Dispose()
                     frmAsientoCierre = Nothing
                 Else
                     ExpertisApp.GenerateMessage("Queda algún asiento sin cuadrar.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -175,6 +177,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 fra.ShowDialog()
 
                 bOK = fra.DialogResult <> DialogResult.Cancel
+                fra.Dispose()
                 If bOK Then
 
                     Me.Execute()
@@ -201,6 +204,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 fra.ShowDialog()
 
                 bOK = fra.DialogResult <> DialogResult.Cancel
+                fra.Dispose()
                 If bOK Then
 
                     Me.Execute()
@@ -221,6 +225,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 fraImp = New frmImportarPlanContable
                 ' The journal is not reloaded after the import, whatever the dialog returns.
                 fraImp.ShowDialog()
+                fraImp.Dispose()
             Else
                 ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Information, Quoted(mstrEjercicioActual))
             End If
@@ -237,6 +242,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             If (frmCopiaEj.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                 Me.Execute()
             End If
+            frmCopiaEj.Dispose()
 
         End Sub
 
