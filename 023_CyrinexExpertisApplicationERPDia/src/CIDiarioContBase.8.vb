@@ -285,13 +285,13 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
     Protected Overridable Sub fwiAsientoDesde_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles fwiAsientoDesde.Validated
       If Length(fwiAsientoDesde.Text) > 0 Then
-        If Length(fwiAsientoDesde.Text) = 0 OrElse fwiAsientoDesde.Text > fwiAsientoHasta.Text Then fwiAsientoHasta.Text = fwiAsientoDesde.Text
+        If Length(fwiAsientoHasta.Text) = 0 OrElse CType(fwiAsientoDesde.Text, Int32) > CType(fwiAsientoHasta.Text, Int32) Then fwiAsientoHasta.Text = fwiAsientoDesde.Text
       End If
     End Sub
 
     Protected Overridable Sub fwiAsientoDesde_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles fwiAsientoDesde.LostFocus
       If Length(fwiAsientoDesde.Text) > 0 Then
-        If Length(fwiAsientoDesde.Text) = 0 OrElse fwiAsientoDesde.Text > fwiAsientoHasta.Text Then fwiAsientoHasta.Text = fwiAsientoDesde.Text
+        If Length(fwiAsientoHasta.Text) = 0 OrElse CType(fwiAsientoDesde.Text, Int32) > CType(fwiAsientoHasta.Text, Int32) Then fwiAsientoHasta.Text = fwiAsientoDesde.Text
       End If
     End Sub
 
