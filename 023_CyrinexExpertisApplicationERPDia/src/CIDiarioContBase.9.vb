@@ -117,9 +117,9 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     If Not blnAbrirFormularioModal Then
                         ActualizarNDAnalitica(intIDApunte, dtAnalitica)
                     End If
-                    ' Rows.Count includes rows marked Deleted, so a breakdown whose lines were all
-                    ' removed still reports 1.
-                    If dtAnalitica IsNot Nothing AndAlso dtAnalitica.Rows.Count > 0 Then
+                    ' Only current rows are counted, so a breakdown whose lines were all
+                    ' removed reports 0.
+                    If dtAnalitica IsNot Nothing AndAlso dtAnalitica.Select(Nothing, Nothing, DataViewRowState.CurrentRows).Length > 0 Then
                         If intExisteDesglose <> 1 Then intExisteDesglose = 1
                     Else
                         If intExisteDesglose <> 0 Then intExisteDesglose = 0
