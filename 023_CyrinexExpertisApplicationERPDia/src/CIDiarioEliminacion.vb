@@ -151,7 +151,7 @@ Public Class CIDiarioEliminacion
                 ' The company condition is an OR: the rows whose IDBBDDConsolidacion matches the
                 ' selected Guid, or the rows with a null IDBBDDConsolidacion whose
                 ' IDEmpresaConsolidacion equals the combo text.
-                If Not CType(cboEmpresaConsolidacion.Value, Guid).Equals(Guid.Empty) Then
+                If Not IsDBNull(cboEmpresaConsolidacion.Value) AndAlso Not CType(cboEmpresaConsolidacion.Value, Guid).Equals(Guid.Empty) Then
                     flt.Add(New GuidFilterItem("IDBBDDConsolidacion", FilterOperator.Equal, cboEmpresaConsolidacion.Value))
                 End If
 
