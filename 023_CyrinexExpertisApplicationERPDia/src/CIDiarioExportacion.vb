@@ -237,6 +237,7 @@ Partial Public Class CIDiarioExportacion
 
     Private Sub CIDiarioCont2_FilterClearing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FilterClearing
         fwiNDocumento.Text = ""
+        fwiNContador.Text = ""
         FwiIDObra.Text = ""
         ' This restores the same default that LoadEnums sets.
         FwiExportado.Value = enumBoolean.No
