@@ -84,6 +84,7 @@ Public Class CIMntoNotasAsientos
 		NtbNumNotaHasta.Value = Nothing
 		NtbNumNotaHasta.Text = String.Empty
 		NtbAsientoDesde.Value = Nothing
+		NtbAsientoHasta.Value = Nothing
 		NtbAsientoHasta.Text = String.Empty
 		ClbFechaApunteDesde.Value = Nothing
 		ClbFechaApunteDesde.Text = String.Empty
