@@ -16,6 +16,11 @@ Public Class CIRegularizacionDivisas
 #Region "Variables Privadas"
 
     Protected mMonInternaA As String
+    ' Year, currency, date and rate used by the last query that loaded the grid.
+    Private mQryEjercicio As Object
+    Private mQryMoneda As Object
+    Private mQryFecha As Object
+    Private mQryCambio As Object
 
 #End Region
 
@@ -90,13 +95,12 @@ Public Class CIRegularizacionDivisas
                     oFil.Add(fElement)
                 Next
 
-                Dim oDataSim As New Business.Financiero.DataSimulacionContableInfoRegDivisas(AdvIDMoneda.Value, oFil)
+                Dim oDataSim As New Business.Financiero.DataSimulacionContableInfoRegDivisas(Me.mQryMoneda, oFil)
                 oDataSim.TipoContabilizacion = Business.BusinessEnum.enumTipoContabilizacion.enumTCAsientoRegularizacionDivisa
-                oDataSim.IDEjercicio = Me.AdvIDEjercicio.Value
-                oDataSim.FechaApunte = Me.cbxFecha.Value
-                ' This is the rate currently in the box. If the date or currency changed since the
-                ' last query, it can differ from the rate the grid rows were computed with.
-                oDataSim.CambioDivisa = Me.nbxCambioDivisa.Value
+                oDataSim.IDEjercicio = Me.mQryEjercicio
+                oDataSim.FechaApunte = Me.mQryFecha
+                ' This is the rate used by the last query, the one the grid rows were computed with.
+                oDataSim.CambioDivisa = Me.mQryCambio
                 oDataSim.Caption = Engine.UI.ExpertisApp.Traslate("Simulación Contable - ASIENTO REGULARIZACION DIVISA -")
                 oDataSim.Filtro = oFil
 
@@ -161,6 +165,10 @@ Public Class CIRegularizacionDivisas
             Dim sSql As String = Engine.UI.ExpertisApp.ExecuteTask(Of Business.Financiero.DiarioContable.DataGetSqlRegularizacionDivisas, String)( _
                                 AddressOf Business.Financiero.DiarioContable.GetSqlRegularizacionDivisas, oData)
             Me.Grid.ViewName = sSql
+            Me.mQryEjercicio = Me.AdvIDEjercicio.Value
+            Me.mQryMoneda = Me.AdvIDMoneda.Value
+            Me.mQryFecha = Me.cbxFecha.Value
+            Me.mQryCambio = Me.nbxCambioDivisa.Value
         Else
             Engine.UI.ExpertisApp.GenerateMessage("Debe indicar el Ejercicio Contable, la Divisa y una Fecha.", _
                                                   MessageBoxButtons.OK, _
