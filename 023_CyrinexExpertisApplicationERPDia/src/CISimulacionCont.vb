@@ -479,8 +479,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
             ' Asigna el Ejercicio Actual
             mstrEjercicioActual = Me.tbsEjercicio.SelectedTab.Key
-            ' Auxiliary digit count for the exercise selected at load. Grid_UpdatingCell uses it
-            ' to expand account codes.
+            ' Auxiliary digit count for the selected exercise; tab clicks refresh it.
+            ' Grid_UpdatingCell uses it to expand account codes.
             mintDigitosAuxiliar = ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf EjercicioContable.GetNDigitosAuxiliar, mstrEjercicioActual)
             Me.Grid.DataSource = dt
 
@@ -746,6 +746,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     ' The exercise is switched before LoadValoresPorDefecto so the new-row
                     ' defaults follow the new tab.
                     mstrEjercicioActual = Me.tbsEjercicio.SelectedTab.Key
+                    mintDigitosAuxiliar = ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf EjercicioContable.GetNDigitosAuxiliar, mstrEjercicioActual)
                     Me.LoadValoresPorDefecto()
 
                     f = New Filter
@@ -874,19 +875,23 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     End If
 
                     If blnInsertar Then
-                        dr = dtDescuadres.NewRow
-                        dr.Item("NAsiento") = Nasien
-                        dr.Item("Fecha") = Fecha
-                        If Not blnEsUltimoApunte Then
+                        If Nasien <> -1 AndAlso Nasien <> iNasiento AndAlso (xRound(HaberTotal, plngDecimales_A) <> 0 _
+                                                 OrElse xRound(HaberTotalB, plngDecimales_B) <> 0) Then
+                            dr = dtDescuadres.NewRow
+                            dr.Item("NAsiento") = Nasien
+                            dr.Item("Fecha") = Fecha
                             dr.Item("Descuadre") = xRound(HaberTotal, plngDecimales_A)
                             dr.Item("DescuadreB") = xRound(HaberTotalB, plngDecimales_B)
-                        Else
+                            dtDescuadres.Rows.Add(dr)
+                        End If
+                        If blnEsUltimoApunte AndAlso (xRound(DebeTotal, plngDecimales_A) <> 0 OrElse xRound(DebeTotalB, plngDecimales_B) <> 0) Then
+                            dr = dtDescuadres.NewRow
+                            dr.Item("NAsiento") = iNasiento
+                            dr.Item("Fecha") = drv.Row.Item("FechaApunte")
                             dr.Item("Descuadre") = xRound(DebeTotal, plngDecimales_A)
                             dr.Item("DescuadreB") = xRound(DebeTotalB, plngDecimales_B)
+                            dtDescuadres.Rows.Add(dr)
                         End If
-
-                        dtDescuadres.Rows.Add(dr)
-
                     End If
 
                     ' Nasien, Fecha and HaberTotal always hold the previous row's entry number,
@@ -1104,7 +1109,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     End If
                     If .Columns.GetColumnInPosition(.Col).Key = c1 Then
                         If e.KeyData = Keys.Add OrElse e.KeyData = Keys.Oemplus Then
-                            Total = xRound(Nz(Me.Grid.GetValue(c1), 0), plngDecimales_A)
+                            Total = xRound(Nz(Me.Grid.GetValue(c1), 0), If(c1 = "ImpDebeB", plngDecimales_B, plngDecimales_A))
                             .SetValue(c2, Total)
                             .SetValue(c1, 0)
                             .SetValue("DH", "H")
@@ -1402,10 +1407,10 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 End If
 
                 If Not e.Cancel Then
-                    ' The leasing undo is keyed on mintIdProceso, not on iProcess.
-                    Select Case mintIdProceso
+                    ' The leasing undo needs the simulation, so it only runs when mdataSimulacion is set.
+                    Select Case iProcess
                         Case enumTipoContabilizacion.PrcContabPagoConcesion, enumTipoContabilizacion.PrcContabLeasing
-                            BorrarFacturas()
+                            If Not mdataSimulacion Is Nothing Then BorrarFacturas()
                     End Select
                 End If
             End If
