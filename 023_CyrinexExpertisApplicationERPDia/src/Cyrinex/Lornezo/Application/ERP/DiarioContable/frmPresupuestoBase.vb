@@ -202,7 +202,7 @@ Public Class frmPresupuestoBase
             .Columns("Presupuesto").FormatString = Settings.NumericFormat
 
             'Calcular Anchura ColumnasEstudio
-            Dim ncolumnas As Integer = .Columns.Count - .Columns("Presupuesto").Index + 1
+            Dim ncolumnas As Integer = Math.Max(.Columns.Count - .Columns("Presupuesto").Index - 1, 1)
 
             Dim ancho As Integer
             Dim sumaanchonocolestudio As Integer
@@ -295,7 +295,7 @@ Public Class frmPresupuestoBase
         Select Case mintTipoPresupuesto
             Case enumTipoPresup.ByAgrupacionCentro
                 'CuentaContable Solo los Imputables
-                oFilter.Clear()
+                oFilter = New Filter
                 oFilter.Add(New StringFilterItem("IDEjercicio", FilterOperator.Equal, Me.mstrIDEjercicio))
                 jngGrid.AdvSearchColumns.Add("CuentaPresupuestaria", "IDCContable", , oFilter)
                 jngGrid.Columns("IDCContable").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Image
@@ -606,7 +606,7 @@ Public Class frmPresupuestoBase
             jngPresupuesto.AdvSearchColumns.Add("CentroCosteAnalitica", "IDCentroCoste", "IDCentroCoste")
             Dim oAS As ASSelectedColumn
             oAS = New ASSelectedColumn("DescCentroCoste", "DescCentroCoste")
-            jngPresupuesto.AdvSearchColumns(0).SelectedColumns.Add(oAS)
+            jngPresupuesto.AdvSearchColumns(jngPresupuesto.AdvSearchColumns.Count - 1).SelectedColumns.Add(oAS)
 
             Dim ico As System.Drawing.Icon
             ico = New System.Drawing.Icon(Resources.AdvSearchIcon, 16, 16)
