@@ -27,12 +27,13 @@ Partial Public Class clsReports
         oFilter.Add(New NumberFilterItem("Tipo", 4))
         drEspeciales = dtPlantilla.Select(oFilter.Compose(New AdoFilterComposer))
         If Not drEspeciales Is Nothing AndAlso drEspeciales.Length > 0 Then
-            Dim frm As New frmLineasEspeciales(dtPlantilla)
-            If frm.ShowDialog = DialogResult.OK Then
-                For Each drv As DataRowView In frm.ImportesLineasEspeciales
-                    dtEspeciales.ImportRow(drv.Row)
-                Next
-            End If
+            Using frm As New frmLineasEspeciales(dtPlantilla)
+                If frm.ShowDialog = DialogResult.OK Then
+                    For Each drv As DataRowView In frm.ImportesLineasEspeciales
+                        dtEspeciales.ImportRow(drv.Row)
+                    Next
+                End If
+            End Using
         End If
         objBalanceInfoRequest.ImportesEspeciales = dtEspeciales
 
