@@ -153,12 +153,13 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 dt = New PlanContable().Filter(f)
 
                 ' The warning appears only when no matching account row exists in the year.
-                blnRes = (dt.Rows.Count = 0)
-                If blnRes Then _
+                blnRes = (dt.Rows.Count > 0)
+                If Not blnRes Then _
                     ExpertisApp.GenerateMessage("La Cuenta Contable, no existe en el Ejercicio actual.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             End If
 
+            Return blnRes
         End Function
         Public Function ValidarFechas(ByVal strFechaDesde As String, _
                                    ByVal strFechaHasta As String) As Boolean
