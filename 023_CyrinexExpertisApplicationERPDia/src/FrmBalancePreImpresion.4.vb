@@ -93,10 +93,10 @@ fin_emp:
                                 ExpertisApp.GenerateMessage("Los campos Mes desde y Mes hasta son obligatorios.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             ElseIf chkMostrarVariaciones.Checked AndAlso chkAñadirColAcumulados.Checked = False AndAlso _
                                     chkComparaAñoAnterior.Checked = False AndAlso chkComparaPresupuesto.Checked = False AndAlso _
-                                    ((New Parametro).ContabilidadMultiple() = True And ChkEjercicioTributario.Checked = False) Then
+                                    ((New Parametro).ContabilidadMultiple() = False OrElse ChkEjercicioTributario.Checked = False) Then
                                 ' Variations need at least one comparison column. This rejection
-                                ' applies only when multiple accounting is on and the tax-year box
-                                ' is unticked.
+                                ' applies unless multiple accounting is on and the tax-year box
+                                ' is ticked.
                                 mblnCerrar = False
                                 mblnCancelar = True
                                 If (New Parametro).ContabilidadMultiple Then
@@ -128,10 +128,9 @@ fin_emp:
                                     Else
                                         Me.Cursor = Cursors.WaitCursor
 
-                                        ' The detail-label array is created once, with one slot or
-                                        ' two when the previous-year column is shown, and reused
-                                        ' on later runs.
-                                        If oParamRequ.MostrarDetalle AndAlso EtiquetasDetalle Is Nothing Then 'Informe que muestra detalle
+                                        ' The detail-label array is created on each detail run, with
+                                        ' one slot or two when the previous-year column is shown.
+                                        If oParamRequ.MostrarDetalle Then 'Informe que muestra detalle
                                             Dim Min As Integer = 1
 
                                             ' Si se muestran dos columnas con detalle,
@@ -163,8 +162,8 @@ fin_emp:
 
                                                 ' -1 means the report has no notes column.
                                                 mPosColumnaNotas = -1
-                                                If maEtiquetasColumnas Is Nothing Then
-                                                    ' Sized from NColumnas only on first use. Clearing
+                                                If maEtiquetasColumnas Is Nothing OrElse maEtiquetasColumnas.Length <> oParamRequ.NColumnas Then
+                                                    ' Sized from NColumnas when missing or of another size. Clearing
                                                     ' it on every run stops labels from an earlier run
                                                     ' carrying over.
                                                     ReDim maEtiquetasColumnas(oParamRequ.NColumnas - 1)
@@ -175,7 +174,7 @@ fin_emp:
                                                 Dim strEtiquetaA_Detalle, strEtiquetaB_Detalle As String
 
                                                 For i = 0 To lenMax
-                                                    If oGenerarBalanceInforme.Columnas(i).Columna = enumbpTipoColumna.Notas Then
+                                                    If Not oGenerarBalanceInforme.Columnas(i) Is Nothing AndAlso oGenerarBalanceInforme.Columnas(i).Columna = enumbpTipoColumna.Notas Then
                                                         mPosColumnaNotas = oGenerarBalanceInforme.Columnas(i).Posicion
                                                     End If
                                                     If Not oGenerarBalanceInforme.Columnas(i) Is Nothing Then
@@ -189,7 +188,7 @@ fin_emp:
                                                         maEtiquetasColumnas(i) = String.Empty
                                                     End If
 
-                                                    If oParamRequ.MostrarDetalle AndAlso ( _
+                                                    If oParamRequ.MostrarDetalle AndAlso Not oGenerarBalanceInforme.Columnas(i) Is Nothing AndAlso ( _
                                                        oGenerarBalanceInforme.Columnas(i).Columna = enumbpTipoColumna.Saldo OrElse _
                                                        oGenerarBalanceInforme.Columnas(i).Columna = enumbpTipoColumna.SaldoTotalAcumulado) Then
                                                         Dim oEjercicioContable As New EjercicioContable
@@ -405,8 +404,8 @@ fin_emp:
                 ' EtiquetaSaldo1..N must match those written by CrearDTInforme.
                 If mstrDataBaseAliasInforme = clsReports.DATABASEALIAS_TIPO_BALANCE_CON_2COLUMNAS_A OrElse _
                    mstrDataBaseAliasInforme = clsReports.DATABASEALIAS_TIPO_BALANCE_CON_NCOLUMNAS_A Then
-                    If maEtiquetasColumnas Is Nothing Then
-                        ' An existing array is reused at its current size and is not resized to
+                    If maEtiquetasColumnas Is Nothing OrElse maEtiquetasColumnas.Length <> mintNumColumnas Then
+                        ' An existing array is reused only when its size already matches
                         ' mintNumColumnas.
                         ReDim maEtiquetasColumnas(mintNumColumnas - 1)
                     End If
