@@ -197,7 +197,7 @@ Public Class FrmBalancePreImpresionAnalitico
     End Sub
 
     Private Sub FwiPeriodoHasta_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles FwiPeriodoHasta.Validating
-        If Len(FwiPeriodoHasta.Value & String.Empty) > 0 AndAlso Len(FwiPeriodoHasta.Value & String.Empty) > 0 Then
+        If Len(FwiPeriodoDesde.Value & String.Empty) > 0 AndAlso Len(FwiPeriodoHasta.Value & String.Empty) > 0 Then
             If FwiPeriodoDesde.Value > FwiPeriodoHasta.Value Then
                 ' Cancelling keeps focus in Hasta until the range is put in order.
                 e.Cancel = True
@@ -262,12 +262,14 @@ Public Class FrmBalancePreImpresionAnalitico
                 mintNumColumnas = infoRequest.NColumnas
                 If Not blnExisteInforme Then
                     Dim cont2 As Integer
-                    ' Created only when the caller has not supplied one: one slot for the current
+                    ' Created when missing or too small for this run: one slot for the current
                     ' year, two when the prior-year column is requested.
-                    If infoRequest.MostrarDetalle AndAlso EtiquetasDetalle Is Nothing Then
+                    If infoRequest.MostrarDetalle Then
                         cont2 = 1
                         If infoRequest.ColumnaAñoAnterior = True Then cont2 = 2
-                        EtiquetasDetalle = System.Array.CreateInstance(GetType(String), cont2)
+                        If EtiquetasDetalle Is Nothing OrElse EtiquetasDetalle.Length < cont2 Then
+                            EtiquetasDetalle = System.Array.CreateInstance(GetType(String), cont2)
+                        End If
                     End If
 
                     'Generamos el informe
@@ -284,9 +286,9 @@ Public Class FrmBalancePreImpresionAnalitico
                         Dim ff As Date
                         Dim PrevEtiqueta1, PrevEtiqueta2 As String
 
-                        ' The array is created only on the first run; later runs reuse it at its
-                        ' first size and only clear it.
-                        If maEtiquetasColumnas Is Nothing Then
+                        ' The array is created when missing or when the column count changes;
+                        ' otherwise it is reused and only cleared.
+                        If maEtiquetasColumnas Is Nothing OrElse maEtiquetasColumnas.Length <> infoRequest.NColumnas Then
                             maEtiquetasColumnas = System.Array.CreateInstance(GetType(String), infoRequest.NColumnas)
                         End If
                         System.Array.Clear(maEtiquetasColumnas, 0, maEtiquetasColumnas.Length)
