@@ -223,7 +223,7 @@ Public Class MntoAsientoPredeter
                                     ' The form gets the credit amount only when the debit is empty
                                     ' or zero and the credit is non-zero. Otherwise it gets the
                                     ' debit, which may be 0.
-                                    If Nz(.Value("ImpDebe"), 0) = 0 AndAlso .Value("ImpHaber") <> 0 Then
+                                    If Nz(.Value("ImpDebe"), 0) = 0 AndAlso Nz(.Value("ImpHaber"), 0) <> 0 Then
                                         dblImporte = .Value("ImpHaber")
                                         strTipoImporte = cnHaber
                                     Else
@@ -309,10 +309,10 @@ Public Class MntoAsientoPredeter
         objFilter.Add(New NumberFilterItem("IDLinea", intIDLinea))
         If Length(strIDCContableNew) > 0 Then
             Dim dr As DataRow
-            ' Rows.Remove drops the rows from the table outright, so they are not left behind in a
-            ' Deleted state.
+            ' Delete leaves stored rows in a Deleted state, so saving removes them from the
+            ' database.
             For Each dr In Me.mdtAnaliticaUpdate.Select(objFilter.Compose(New AdoFilterComposer))
-                Me.mdtAnaliticaUpdate.Rows.Remove(dr)
+                dr.Delete()
             Next
             '/Si la cuenta ha cambiado perderemos todos los datos analiticos corrrespondientes a la antigua cuenta y su Analitica predeterminada se propondra.
             Me.AnnadirAnaliticaPredeterminada(intIDLinea, dblImpApunte, strIDCContableNew, intDecimalesA)
