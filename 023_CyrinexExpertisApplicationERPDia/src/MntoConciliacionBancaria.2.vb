@@ -122,8 +122,8 @@ Partial Public Class MntoConciliacionBancaria
         mPathOrigen = oParametro.CSB43PathFicheroOrigen()
         mPathDestino = oParametro.CSB43PathFicheroDestino()
         ' Missing folders are created at startup so the file dialog and the later move find them.
-        If Not IO.Directory.Exists(mPathOrigen) Then IO.Directory.CreateDirectory(mPathOrigen)
-        If Not IO.Directory.Exists(mPathDestino) Then IO.Directory.CreateDirectory(mPathDestino)
+        If Length(mPathOrigen) > 0 AndAlso Not IO.Directory.Exists(mPathOrigen) Then IO.Directory.CreateDirectory(mPathOrigen)
+        If Length(mPathDestino) > 0 AndAlso Not IO.Directory.Exists(mPathDestino) Then IO.Directory.CreateDirectory(mPathDestino)
         Me.dudDiasTolerancia.Value = oParametro.CSB43DiasTolerancia
 
     End Sub
@@ -187,6 +187,7 @@ Partial Public Class MntoConciliacionBancaria
     Private Function CrearDtFichero(ByVal IDBanco As String) As DataTable
 
         Dim filenumber As Integer
+        Dim blnLeido As Boolean
         Try
             Dim dtCSB43 As New DataTable
             dtCSB43.Columns.Add("Linea", GetType(String))
@@ -280,6 +281,7 @@ Partial Public Class MntoConciliacionBancaria
 
                 End If
             End If
+            blnLeido = True
             Return dtCSB43
         Catch ex As System.Exception
             ExpertisApp.GenerateMessage(ex.Message, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
@@ -289,8 +291,12 @@ Partial Public Class MntoConciliacionBancaria
                 FileClose(filenumber)
                 ' The move runs only when both paths are filled in, and it takes the file out of
                 ' the origin folder.
-                If Length(txtPathOrigen.Text) > 0 AndAlso Length(txtPathDestino.Text) > 0 Then
-                    IO.File.Move(txtPathOrigen.Text, txtPathDestino.Text)
+                If blnLeido AndAlso Length(txtPathOrigen.Text) > 0 AndAlso Length(txtPathDestino.Text) > 0 Then
+                    Try
+                        IO.File.Move(txtPathOrigen.Text, txtPathDestino.Text)
+                    Catch ex As System.Exception
+                        ExpertisApp.GenerateMessage(ex.Message, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+                    End Try
                 End If
             End If
         End Try
