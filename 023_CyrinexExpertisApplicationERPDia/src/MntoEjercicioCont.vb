@@ -61,10 +61,11 @@ Public Class MntoEjercicioCont
     Private Sub MntoEjercicioCont_RecordUpdated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.RecordUpdated
         If Me.mblnRecordAdded AndAlso (Length(Me.txtIDEjercicio.Text) > 0) Then
             If ExpertisApp.GenerateMessage("¿Desea importar el Plan Contable desde otro Ejercicio Contable?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                Dim f As New frmMntoEjerContImpPlan
+                Using f As New frmMntoEjerContImpPlan
 
-                f.EjercicioDestino = Me.txtIDEjercicio.Text
-                f.ShowDialog()
+                    f.EjercicioDestino = Me.txtIDEjercicio.Text
+                    f.ShowDialog()
+                End Using
             End If
             Me.mblnRecordAdded = False
         End If
@@ -103,16 +104,17 @@ Public Class MntoEjercicioCont
     ''' and the user agrees.
     ''' </summary>
     Private Sub AccionCrearNuevoEjercicio()
-        Dim f As New frmCrearNuevoEjercicio
+        Using f As New frmCrearNuevoEjercicio
 
-        f.EjercicioOrigen = Me.CurrentRow
-        If f.ShowDialog = DialogResult.OK Then
-            If Length(f.IDEjercicioCreado) > 0 Then
-                If ExpertisApp.GenerateMessage("¿Desea visualizar el nuevo Ejercicio creado?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
-                    Me.GotoRecord(f.IDEjercicioCreado)
+            f.EjercicioOrigen = Me.CurrentRow
+            If f.ShowDialog = DialogResult.OK Then
+                If Length(f.IDEjercicioCreado) > 0 Then
+                    If ExpertisApp.GenerateMessage("¿Desea visualizar el nuevo Ejercicio creado?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
+                        Me.GotoRecord(f.IDEjercicioCreado)
+                    End If
                 End If
             End If
-        End If
+        End Using
     End Sub
 
     ''' <summary>
