@@ -265,13 +265,19 @@ Public Class MntoLecturaMasivaCSB43
                     vlResultado = False
                     ExpertisApp.GenerateMessage(ex.Message, System.Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Stop)
                 Finally
+                    vlDatos.Rows.Clear()
                     ' The file is moved out of the input folder even when reading or processing
                     ' threw. A failing file is therefore not read again on the next load.
                     If Not vlFileHandle = 0 Then
                         FileClose(vlFileHandle)
                         If [Global].Length(vlFichero) > 0 AndAlso _
                            [Global].Length(vlFicheroDestino) > 0 Then
-                            IO.File.Move(vlFichero, vlFicheroDestino)
+                            Try
+                                IO.File.Move(vlFichero, vlFicheroDestino)
+                            Catch exMove As Exception
+                                vlResultado = False
+                                ExpertisApp.GenerateMessage(exMove.Message, System.Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Stop)
+                            End Try
                         End If
                     End If
                 End Try
