@@ -31,7 +31,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         ''' </summary>
         Private Const cnDATABASEALIAS_LISTADO_PLAN_CONTABLE As String = "LPLAN"
 
-        Private blnCheckTipoCuenta As Boolean
+        Private blnCheckTipoCuenta As Boolean = True
         Private mblnContAnalitica As Boolean
         Private mstrIDEjercicio As String
         Private mintDigitosAuxiliar As Integer
