@@ -128,6 +128,7 @@ Public Class MntoPresupuestoBase
                 frm.Ejercicio = Me.FwiEjercicio.Text
                 frm.DescEjercicio = Me.lblcFwiEjercicio.Text
                 frm.ShowDialog()
+                frm.Dispose()
             Case Cyrinex.Expertis.Business.BusinessEnum.enumTipoPresup.PresupCta
                 Dim frm As New frmPresupuestoCuenta
                 frm.IDCContable = mstrIDCContable
@@ -135,6 +136,7 @@ Public Class MntoPresupuestoBase
                 frm.Ejercicio = Me.FwiEjercicio.Text
                 frm.DescEjercicio = Me.lblcFwiEjercicio.Text
                 frm.ShowDialog()
+                frm.Dispose()
             Case Cyrinex.Expertis.Business.BusinessEnum.enumTipoPresup.PresupAgr
                 Dim frm As New frmPresupuestoAgrupacion
                 frm.IDAgrupacion = mstrIDAgrupacion
@@ -142,6 +144,7 @@ Public Class MntoPresupuestoBase
                 frm.Ejercicio = Me.FwiEjercicio.Text
                 frm.DescEjercicio = Me.lblcFwiEjercicio.Text
                 frm.ShowDialog()
+                frm.Dispose()
         End Select
     End Sub
 
@@ -157,6 +160,7 @@ Public Class MntoPresupuestoBase
         frm.Ejercicio = Me.FwiEjercicio.Text
         frm.TipoPresupuesto = mintTipoPresupuesto
         frm.ShowDialog()
+        frm.Dispose()
         frm = Nothing
     End Sub
 
