@@ -239,7 +239,7 @@ Partial Public Class MntoPresupuestoCuenta
             ' Example: with a grid width of 448, areaTotal = 448 - 100 - 120 = 228. With 12
             ' periods each column gets 19, which is raised to the 100 minimum, so the months
             ' scroll while the two frozen columns stay visible.
-            anchoColumnas = areaTotal / colCount
+            If colCount > 0 Then anchoColumnas = areaTotal / colCount
             If anchoColumnas < 100 Then anchoColumnas = 100
 
             For col As Integer = .Columns("Presupuesto").Index + 1 To .Columns.Count - 1
