@@ -49,6 +49,8 @@ Public Class Regularizacion8y9
     ' The entry date defaults to today when there are no parameters or when Fecha is empty.
     If Me.Params Is Nothing OrElse Length(Me.Params("Fecha")) = 0 Then
       Me.cmbFecha.Value = Today
+    Else
+      Me.cmbFecha.Value = Me.Params("Fecha")
     End If
   End Sub
 
