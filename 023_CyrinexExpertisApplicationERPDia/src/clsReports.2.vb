@@ -253,7 +253,7 @@ Partial Public Class clsReports
                                 Next
                             End If
 
-                            dtEA2 = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("vNegPeriodosLimiteEjercicio", New Cyrinex.Expertis.Engine.FilterItem("IDEjercicio", dataCuentaDebeHaber.IDEjercicio))
+                            dtEA2 = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("vNegPeriodosLimiteEjercicio", New Cyrinex.Expertis.Engine.FilterItem("IDEjercicio", dtEA.Rows(0).Item("IDEjercicioAnterior")))
                             If dtEA2.Rows.Count > 0 Then
                                 dataCuentaDebeHaber.IDEjercicio = dtEA.Rows(0).Item("IDEjercicioAnterior")
                                 dataCuentaDebeHaber.MesDesde = CInt(dtEA2.Rows(0).Item("MesDesde"))
