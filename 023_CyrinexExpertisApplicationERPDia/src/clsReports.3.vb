@@ -152,9 +152,14 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             End If
 
             If Len(htParameters.Item("CuentaHasta")) Then
-                ' The upper bound is cut to lngLenCuenta characters before the text comparison, so
-                ' CuentaHasta 4309999 with level 4 gives Cuenta <= 4309.
-                objFilter.Add(New StringFilterItem("Cuenta", FilterOperator.LessEqual, Left(htParameters.Item("CuentaHasta"), lngLenCuenta)))
+                ' When a level is chosen, the upper bound is cut to lngLenCuenta characters before the
+                ' text comparison, so CuentaHasta 4309999 with level 4 gives Cuenta <= 4309.
+                ' With no level, the whole CuentaHasta is used.
+                If lngLenCuenta > 0 Then
+                    objFilter.Add(New StringFilterItem("Cuenta", FilterOperator.LessEqual, Left(htParameters.Item("CuentaHasta"), lngLenCuenta)))
+                Else
+                    objFilter.Add(New StringFilterItem("Cuenta", FilterOperator.LessEqual, htParameters.Item("CuentaHasta")))
+                End If
             End If
 
         End Sub
