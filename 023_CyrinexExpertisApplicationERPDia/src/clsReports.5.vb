@@ -121,10 +121,11 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End If
 
         ' Rows converted in the first pass had DebeA and HaberA written back into dtBalance, so
-        ' this query, run afterwards, selects them too. Their opening amounts are then copied onto
-        ' the report row already added for the same Cuenta.
+        ' this query, run afterwards, leaves out the rows of the first pass. Opening amounts of the
+        ' remaining rows are copied onto the report row already added for the same Cuenta.
         Dim lstDebeApertura = (From filaDebeApertura As DataRow In dtBalance.AsEnumerable() _
-            Where filaDebeApertura.Field(Of Double)("DebeA") <> 0.0 OrElse filaDebeApertura.Field(Of Double)("HaberA") <> 0.0 _
+            Where (filaDebeApertura.Field(Of Double)("DebeA") <> 0.0 OrElse filaDebeApertura.Field(Of Double)("HaberA") <> 0.0) _
+                AndAlso Not lstDebeAperturaA.Contains(filaDebeApertura) _
             Select filaDebeApertura).ToList()
 
         Dim lstFilas As List(Of DataRow)
@@ -139,8 +140,13 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     Select filaImporteApertura).ToList()
 
                 If lstFilas.Count > 0 Then
-                    lstFilas(0)("DebeApertura") = row("DebeA")
-                    lstFilas(0)("HaberApertura") = row("HaberA")
+                    If bPorMoneda Then
+                        lstFilas(0)("DebeApertura") = row("DebeA")
+                        lstFilas(0)("HaberApertura") = row("HaberA")
+                    Else
+                        lstFilas(0)("DebeApertura") = row("DebeB")
+                        lstFilas(0)("HaberApertura") = row("HaberB")
+                    End If
 
                     ' The balance combines period and opening amounts. For example, Debe 500 plus
                     ' DebeApertura 200, minus Haber 100 plus HaberApertura 900, gives -300, so
