@@ -140,7 +140,6 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                         drResult("CantidadTrib") = dImporteB
                     End If
                     dtReport.Rows.Add(drResult)
-                End If
 
                 ' Ahora sacamos los saldos en euros y pesetas
                 strFilterCtaTrib = "Cuenta = '" & dr("Cuenta") & "'"
@@ -172,6 +171,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 Else
                     dtReport.Rows(dtReport.Rows.Count - 1)("CantidadPID") = Math.Abs(Nz(dtReport.Rows(dtReport.Rows.Count - 1)("CantidadNIIF"), 0) - Nz(dtReport.Rows(dtReport.Rows.Count - 1)("CantidadTrib"), 0))
                 End If
+                End If
             Next
 
             ' Second pass adds NIIF accounts that have no report row yet. dtReport is searched
@@ -195,9 +195,9 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     dImporteB = drT("DebeB") - drT("HaberB")
 
 
-                    ' A NIIF-only row has no CantidadTrib. Its whole balance goes to CantidadAID
-                    ' as an absolute value, so Debe 0 and Haber 80 give CantidadNIIF -80 and
-                    ' CantidadAID 80.
+                    ' A NIIF-only row has no CantidadTrib. A positive balance goes to CantidadAID
+                    ' and any other to CantidadPID as an absolute value, so Debe 0 and Haber 80
+                    ' give CantidadNIIF -80 and CantidadPID 80.
                     If Not (dDebeA_A = 0) OrElse Not (dHaberA_A = 0) Then
                         drResult = dtReport.NewRow
 
@@ -223,7 +223,11 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
                             ' Datos NIIF
                             drResult("CantidadNIIF") = dImporteA
-                            drResult("CantidadAID") = Math.Abs(dImporteA)
+                            If dImporteA > 0 Then
+                                drResult("CantidadAID") = Math.Abs(dImporteA)
+                            Else
+                                drResult("CantidadPID") = Math.Abs(dImporteA)
+                            End If
                         Else
                             If htParameters("PorCentroCosteChecked") Then
                                 drResult("IdCentroCoste") = drT("IdCentroCoste")
@@ -242,7 +246,11 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
                             ' Datos NIIF
                             drResult("CantidadNIIF") = dImporteB
-                            drResult("CantidadAID") = Math.Abs(dImporteB)
+                            If dImporteB > 0 Then
+                                drResult("CantidadAID") = Math.Abs(dImporteB)
+                            Else
+                                drResult("CantidadPID") = Math.Abs(dImporteB)
+                            End If
                         End If
                         dtReport.Rows.Add(drResult)
                     End If
