@@ -149,12 +149,14 @@ Partial Public Class clsReports
             objcFormulas("Abrev_Moneda").Text = DiarioContableGeneral.pstrAbv_B
         End If
 
+        If 0 <> intHayParametros Then
         ' The month text is written only when a month number is given.
         If Length(htParameters("Mes")) > 0 Then objcFormulas("Mes").Text = htParameters("Mes") & " - " & htParameters("MesNombre")
         objcFormulas("IdEjercicio").Text = htParameters("EjercicioActual")
         ' Same lookup: a missing fiscal year leaves DescEjercicio unchanged.
         Dim dtEjercicio As DataTable = CType(New EjercicioContable, BusinessHelper).SelOnPrimaryKey(htParameters("EjercicioActual"))
         If dtEjercicio.Rows.Count > 0 Then objcFormulas("DescEjercicio").Text = dtEjercicio.Rows(0)("DescEjercicio")
+        End If
 
     End Sub
 
@@ -297,6 +299,8 @@ Partial Public Class clsReports
 
         End If
 
+        ' True when a required field is missing, so the callers generate the report only on False.
+        Return objBalanceInfoRequest Is Nothing OrElse blnFaltanCamposObligatorios
     End Function
     ''' <summary>
     ''' Método que establecerá en la propiedad DataBaseAliasReport del objeto BalancePersonalizadoInfoRequest el nombre y ruta del informe a generar, dependiendo del tipo de informe que elijamos, en el campo TipoInforme. (Por Meses, Acumulado y Detallado y Estado Financiero de Balance de Situación y Patrimonio Neto)
