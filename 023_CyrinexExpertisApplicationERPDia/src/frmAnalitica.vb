@@ -225,7 +225,7 @@ Public Class frmAnalitica
         dblSuma = SumaPorcentaje()
         ' This runs after every add, update and delete, so the label always matches the grid's
         ' total.
-        lblPorcentajeAsignado.Text = dblSuma
+        lblPorcentajeAsignado.Text = Format(dblSuma, "#,0.00") & " %"
         'Si es afegeix una línea, es posa el resultat de la resta 
         ' (100 - SUMA de la columna 'Porcentaje') dels anteriors registres
         jsGrid.Columns("Porcentaje").DefaultValue = Engine.Global.xRound(100.0# - dblSuma, cn_DECIMALES_PORCENTAJE)
@@ -284,26 +284,26 @@ Public Class frmAnalitica
             Dtb = Cc.SelOnPrimaryKey(DrwTest("IDCentroCoste"))
             ' Only codes not found by primary key are created. Each new centre gets the
             ' description "Desc. Centro: " plus the code, and its level fields are cut at
-            ' 3-character steps. The code therefore needs at least 3 × levels characters for these
-            ' Substring calls.
+            ' 3-character steps. A code shorter than 3 × levels characters leaves the missing
+            ' levels short or empty.
             If Dtb.Rows.Count = 0 Then
                 DrwNew = DtbSave.NewRow()
                 DrwNew("IDCentroCoste") = DrwTest("IDCentroCoste")
                 DrwNew("DescCentroCoste") = "Desc. Centro: " & DrwTest("IDCentroCoste")
                 If MIntNiveles >= 1 Then
-                    DrwNew("IDAnalitica1") = DrwNew("IDCentroCoste").Substring(0, 3)
+                    DrwNew("IDAnalitica1") = Mid(DrwNew("IDCentroCoste"), 1, 3)
                 End If
                 If MIntNiveles >= 2 Then
-                    DrwNew("IDAnalitica2") = DrwNew("IDCentroCoste").Substring(3, 3)
+                    DrwNew("IDAnalitica2") = Mid(DrwNew("IDCentroCoste"), 4, 3)
                 End If
                 If MIntNiveles >= 3 Then
-                    DrwNew("IDAnalitica3") = DrwNew("IDCentroCoste").Substring(6, 3)
+                    DrwNew("IDAnalitica3") = Mid(DrwNew("IDCentroCoste"), 7, 3)
                 End If
                 If MIntNiveles >= 4 Then
-                    DrwNew("IDAnalitica4") = DrwNew("IDCentroCoste").Substring(9, 3)
+                    DrwNew("IDAnalitica4") = Mid(DrwNew("IDCentroCoste"), 10, 3)
                 End If
                 If MIntNiveles >= 5 Then
-                    DrwNew("IDAnalitica5") = DrwNew("IDCentroCoste").Substring(12, 3)
+                    DrwNew("IDAnalitica5") = Mid(DrwNew("IDCentroCoste"), 13, 3)
                 End If
                 DtbSave.Rows.Add(DrwNew)
             End If
@@ -455,6 +455,12 @@ Public Class frmAnalitica
                     SubGrid.SetValue("IDAnalitica5", strValue.Substring(12, 3))
                     Me.SubGrid.Columns("IDAnalitica5").DefaultValue = strValue.Substring(12, 3)
                 End If
+            Else
+                Me.SubGrid.Columns("IDAnalitica1").DefaultValue = String.Empty
+                Me.SubGrid.Columns("IDAnalitica2").DefaultValue = String.Empty
+                Me.SubGrid.Columns("IDAnalitica3").DefaultValue = String.Empty
+                Me.SubGrid.Columns("IDAnalitica4").DefaultValue = String.Empty
+                Me.SubGrid.Columns("IDAnalitica5").DefaultValue = String.Empty
             End If
         Else
             ' Column defaults set by the previous edit would otherwise carry over into an empty
@@ -583,9 +589,9 @@ Public Class frmAnalitica
         ' it is. mblnTieneAnalitica then stays False.
         If Not jsGrid.DataSource Is Nothing AndAlso jsGrid.RowCount > 0 Then
             mblnTieneAnalitica = True
-            ' The comparison is exact, with no tolerance, so a total of 99.99 is rejected. The
-            ' form stays open with mblnCancel set.
-            If Not SumaPorcentaje() = 100 Then
+            ' The total is rounded to two decimals and must equal 100, so a total of 99.99 is
+            ' rejected. The form stays open with mblnCancel set.
+            If Not Engine.Global.xRound(SumaPorcentaje(), cn_DECIMALES_PORCENTAJE) = 100 Then
                 ExpertisApp.GenerateMessage("El desglose analítico debe ser el 100 %.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 mblnCancel = True
 
