@@ -103,7 +103,8 @@ Public Class frmBalanceGeneral
     ''' PuntoPorCero rewrites it.
     ''' </summary>
     Protected Overridable Sub fwiCuentaDesde_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaDesde.Validating
-        e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaHasta.Text)
+        ' Validated copies Desde into Hasta, so the range is checked against that value.
+        e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaDesde.Text)
     End Sub
 
     Protected Overridable Sub fwiCuentaHasta_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaHasta.Validating
