@@ -482,7 +482,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                 'Parámetros niveles analíticos 
                 htbParametros("PorCentroCosteChecked") = chkPorCentroCoste.Checked
                 htbParametros("CGestionDesde") = cboCentroGestionDesde.Value
-                htbParametros("CGestionHasta") = cboCentroGestionDesde.Value
+                htbParametros("CGestionHasta") = cboCentroGestionHasta.Value
 
                 htbParametros("CCosteDesde") = cboCCosteD.Text
                 htbParametros("CCosteHasta") = cboCCosteH.Text
