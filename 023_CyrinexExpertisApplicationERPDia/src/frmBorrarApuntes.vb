@@ -76,8 +76,8 @@ Public Class frmBorrarApuntes
         If blnAuxFwICContableDesde <> 0 Then
             ' The codes are compared as numbers, not as text, so both must convert to Long under
             ' Option Strict Off.
-            lngCuentaDesde = FwICContableDesde.Text
-            lngCuentaHasta = FwiCContableHasta.Text
+            lngCuentaDesde = CommonMembers.PuntoPorCero(FwICContableDesde.Text, FwICContableDesde.MaxLength, DiarioContableGeneral.mstrEjercicioActual)
+            lngCuentaHasta = CommonMembers.PuntoPorCero(FwiCContableHasta.Text, FwiCContableHasta.MaxLength, DiarioContableGeneral.mstrEjercicioActual)
             'Verificar por si pone la C. Contable Hasta 5209999999
             If lngCuentaDesde > lngCuentaHasta Then
                 blnCancel = True
