@@ -66,6 +66,7 @@ Public Class frmConciliacionMasiva
             mdatFechaHasta = CDate(fwiFechaHasta.Value)
             Me.Close()
         Else
+            Me.DialogResult = DialogResult.None
             ExpertisApp.GenerateMessage("El campo Fecha Hasta es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             fwiFechaHasta.Focus()
         End If
