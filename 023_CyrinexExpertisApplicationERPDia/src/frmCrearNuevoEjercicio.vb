@@ -72,7 +72,8 @@ Public Class frmCrearNuevoEjercicio
             ' from a consolidation year. A null flag counts as False.
             Me.rbtConsolidacion.Enabled = Not Nz(Me.mEjercicioOrigen("Consolidacion"), False)
             Me.rbtEliminacion.Enabled = Nz(Me.mEjercicioOrigen("Consolidacion"), False)
-            If Me.rbtTributario.Visible Then
+            Dim prmContabilidadMultiple As New Parametro
+            If prmContabilidadMultiple.ContabilidadMultiple Then
                 ' Tributario stays enabled when the source year is an elimination year, a
                 ' consolidation year, or already has an IDEjercicioTributario. Only a plain year
                 ' without a tax year disables it.
