@@ -98,7 +98,6 @@ Public Class frmCuentaExplotacion
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("El campo Mes es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 mblnCancelar = True
                 mdtReport = Nothing
-                mobjcFormulasReport = Nothing
             Else
                 hshParameters = New Hashtable
 
