@@ -90,6 +90,8 @@ Public Class frmDiarioAsientoApertura
                     If intRdo > 0 Then
                         Call ExpertisApp.GenerateMessage("Se han generado {0} apuntes.", MessageBoxButtons.OK, MessageBoxIcon.Information, intRdo)
                         Me.Close()
+                    Else
+                        mblnCerrar = False
                     End If
                 Else
                     mblnCerrar = False
