@@ -93,12 +93,15 @@ Public Class frmDiarioAsientoRegulariz
         ' Checks run in field order, and only the first empty field gets focus.
         If Len(fwiNAsiento.Text) = 0 Then
             ExpertisApp.GenerateMessage("Introduzca el número de asiento.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.DialogResult = DialogResult.None
             fwiNAsiento.Focus()
         ElseIf Len(FwIIDCContable.Text) = 0 Then
             ExpertisApp.GenerateMessage("Introduzca la cuenta de pérdidas y ganancias.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.DialogResult = DialogResult.None
             FwIIDCContable.Focus()
         ElseIf Len(fwiFechaAsiento.Value & String.Empty) = 0 Then
             ExpertisApp.GenerateMessage("Introduzca la fecha de asiento.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.DialogResult = DialogResult.None
             fwiFechaAsiento.Focus()
         Else
             Me.Close()
