@@ -210,8 +210,8 @@ Public Class frmEliminacionConsolidacion
     End Sub
 
     Private Sub jngConsolidacion_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles jngConsolidacion.EditingCell
-        ' The year dropdown is never rebuilt for the new-record row or for the Actualizar column.
-        If e.Column.Key = "Actualizar" OrElse Me.jngConsolidacion.Row = -1 Then Exit Sub
+        ' The year dropdown is never rebuilt for the Actualizar column.
+        If e.Column.Key = "Actualizar" Then Exit Sub
         Select Case e.Column.Key
             Case "IDEjercicioConsolidacion"
                 Dim strDescEmpresa As String
