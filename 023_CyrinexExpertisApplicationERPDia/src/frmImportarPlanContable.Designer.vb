@@ -53,7 +53,7 @@ Partial Class frmImportarPlanContable
         '
         'cmbAceptar
         '
-        DirectCast(Me.cmbAceptar, Janus.Windows.EditControls.UIButton).DialogResult = System.Windows.Forms.DialogResult.OK
+        DirectCast(Me.cmbAceptar, Janus.Windows.EditControls.UIButton).DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmbAceptar.Location = New System.Drawing.Point(100, 96)
         Me.cmbAceptar.Name = "cmbAceptar"
         Me.cmbAceptar.Size = New System.Drawing.Size(89, 25)
