@@ -274,7 +274,7 @@ Public Class frmOperacionesCContables
                     (AddressOf CuentaPresupuestaria.DeleteCuentasPresupuestarias, objBajaCuentas) Then _
                 ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-            Me.Cursor = Cursors.WaitCursor
+            Me.Cursor = Cursors.Default
             Me.Close()
         End If
 
