@@ -100,12 +100,15 @@ Public Class frmPresupuestoCuenta
     intIcon = MessageBoxIcon.Question
     If ExpertisApp.GenerateMessage(strConfirm, intButtons, intIcon, vbNewLine) = Windows.Forms.DialogResult.Yes Then
       Me.Cursor = Cursors.WaitCursor
-      ' CDbl throws if the amount box is empty or not numeric.
-      Dim oData As New DataDistribuirPresupuesto(CType(jngPresupuesto.DataSource, DataTable), mstrIDEjercicio, Me.mstrIDCContable, fwiCentroGestion.Text, CDbl(FwiImporte.Text))
-      ExpertisApp.ExecuteTask(Of DataDistribuirPresupuesto)(AddressOf DistribuirPresupuestoPorCentroGestion, oData)
-      'Recargamos los datos
-      Me.LoadGrid()
-      Me.Cursor = Cursors.Default
+      Try
+        ' CDbl throws if the amount box is empty or not numeric.
+        Dim oData As New DataDistribuirPresupuesto(CType(jngPresupuesto.DataSource, DataTable), mstrIDEjercicio, Me.mstrIDCContable, fwiCentroGestion.Text, CDbl(FwiImporte.Text))
+        ExpertisApp.ExecuteTask(Of DataDistribuirPresupuesto)(AddressOf DistribuirPresupuestoPorCentroGestion, oData)
+        'Recargamos los datos
+        Me.LoadGrid()
+      Finally
+        Me.Cursor = Cursors.Default
+      End Try
     End If
   End Sub
 
