@@ -62,6 +62,10 @@ Public Class frmReasignarAnalitica
                 ExpertisApp.GenerateMessage("La suma de los porcentajes es diferente de 100%.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return False
             End If
+            If dtCentros.Select("IDCentroCoste IS NULL OR IDCentroCoste = ''").Length > 0 Then
+                ExpertisApp.GenerateMessage("No se ha seleccionado un centro de coste de destino.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return False
+            End If
         Else
             ExpertisApp.GenerateMessage("No se han introducido datos.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
