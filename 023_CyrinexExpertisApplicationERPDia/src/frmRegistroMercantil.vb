@@ -142,22 +142,22 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     End If
                 Next
 
-                If New Parametro().ExpertisSAAS Then
+                If New Parametro().ExpertisSAAS AndAlso dtParametros.Rows.Count > 0 Then
                     Dim dtEmpresa As DataTable = ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf DatosEmpresa.FilterSinLogos, Nothing)
                     If Not dtEmpresa Is Nothing AndAlso dtEmpresa.Rows.Count > 0 Then
                         ' Only empty fields are filled, and values already present are kept. The
                         ' company CIF fills both NIF fields.
-                        If Length(dtDetalle.Rows(0)("NIFDeclarante")) = 0 Then
-                            dtDetalle.Rows(0)("NIFDeclarante") = dtEmpresa.Rows(0)("Cif")
+                        If Length(dtParametros.Rows(0)("NIFDeclarante")) = 0 Then
+                            dtParametros.Rows(0)("NIFDeclarante") = dtEmpresa.Rows(0)("Cif")
                         End If
-                        If Length(dtDetalle.Rows(0)("RazonSocialDeclarante")) = 0 Then
-                            dtDetalle.Rows(0)("RazonSocialDeclarante") = dtEmpresa.Rows(0)("DescEmpresa")
+                        If Length(dtParametros.Rows(0)("RazonSocialDeclarante")) = 0 Then
+                            dtParametros.Rows(0)("RazonSocialDeclarante") = dtEmpresa.Rows(0)("DescEmpresa")
                         End If
-                        If Length(dtDetalle.Rows(0)("TelefonoContacto")) = 0 Then
-                            dtDetalle.Rows(0)("TelefonoContacto") = dtEmpresa.Rows(0)("Telefono")
+                        If Length(dtParametros.Rows(0)("TelefonoContacto")) = 0 Then
+                            dtParametros.Rows(0)("TelefonoContacto") = dtEmpresa.Rows(0)("Telefono")
                         End If
-                        If Length(dtDetalle.Rows(0)("NIFRepresentante")) = 0 Then
-                            dtDetalle.Rows(0)("NIFRepresentante") = dtEmpresa.Rows(0)("Cif")
+                        If Length(dtParametros.Rows(0)("NIFRepresentante")) = 0 Then
+                            dtParametros.Rows(0)("NIFRepresentante") = dtEmpresa.Rows(0)("Cif")
                         End If
                     Else
                         ExpertisApp.GenerateMessage("No se han configurado los datos de Datos Empresa.{0}Por favor, revise la configuración.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, vbNewLine)
@@ -466,6 +466,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                     ' Equity lines carry keys of the form "prefix/AÑO" or "prefix/AÑO-1". The key
                     ' is split only when the slash comes after at least one character.
                     IDCuentaPatrimonio = strClaveRM.IndexOf("/")
+                    strClavePatrimonio = String.Empty
+                    strTipoPatrimonio = String.Empty
                     If Length(strClaveRM) > 0 Then
                         If IDCuentaPatrimonio > 0 Then
                             strClavePatrimonio = strClaveRM.Substring(0, IDCuentaPatrimonio)
@@ -513,7 +515,9 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
                         End If
 
                         drNewClave("Valor") = FormatoNumericoTexto(xRound(ImporteCuenta, MonInfoA.NDecimalesImporte))
-                        data.Claves.Rows.Add(drNewClave)
+                        If Length(drNewClave("Codigo")) > 0 Then
+                            data.Claves.Rows.Add(drNewClave)
+                        End If
                     End If
                 Next
 
@@ -712,7 +716,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         Dim cnDirectorioTrabajo As String = ""
 
         Private Sub BorrarDeposito()
-            Shell(cnProgramaBatch & " /BORRAR /NOMBRE:" & cnDirectorioTrabajo & cnNombreDeposito)
+            Shell(cnProgramaBatch & " /BORRAR /NOMBRE:" & cnNombreDeposito, AppWinStyle.MinimizedFocus, True)
         End Sub
 
         Private Function CargarDeposito() As Boolean
