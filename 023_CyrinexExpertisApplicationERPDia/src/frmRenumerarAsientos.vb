@@ -34,7 +34,7 @@ Public Class frmRenumerarAsientos
             fwiPorAsiento.Checked = False
         End If
     End Sub
-    Private Sub fwiPorAsiento_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles fwiPorFecha.CheckedChanged
+    Private Sub fwiPorAsiento_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles fwiPorAsiento.CheckedChanged
         If fwiPorAsiento.Checked Then
             fwiPorFecha.Checked = False
         End If
