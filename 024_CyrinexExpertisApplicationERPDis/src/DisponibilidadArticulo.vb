@@ -20,6 +20,8 @@ Public Class DisponibilidadArticulo
 
     Protected Overloads Overrides Sub OnQueryExecuting(ByVal e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs)
 
+        MyBase.OnQueryExecuting(e)
+
         ' A cancelled query leaves the grid untouched.
         If e.Cancel Then Return
 
@@ -42,7 +44,7 @@ Public Class DisponibilidadArticulo
                   oPar)
             Me.Grid.DataSource = dt
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
 
