@@ -48,6 +48,7 @@ Public Class DisponibilidadArticuloAlmacen
 
             Me.Grid.DataSource = dt
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -70,6 +71,8 @@ Public Class DisponibilidadArticuloAlmacen
     Private Sub DisponibilidadArticuloAlmacen_FilterClearing(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FilterClearing
         advAlmacen.Text = Nothing
         txtPendiente.Text = Nothing
+        txtDifPtoPedido.Text = Nothing
+        txtDifStockSeg.Text = Nothing
 
     End Sub
 
