@@ -52,6 +52,7 @@ Public Class DisponibilidadObra
 
                    Me.Grid.DataSource = dtAux
                Catch ex As Exception
+                   MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                End Try
            End With
