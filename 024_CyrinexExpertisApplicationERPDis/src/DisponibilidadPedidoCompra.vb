@@ -99,6 +99,7 @@ Public Class DisponibilidadPedidoCompra
                 End If
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
+                Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 Me.Cursor = Cursors.Default
                 RecordsState = UI.RecordsState.ReadingOk
