@@ -109,6 +109,7 @@ Public Class DisponibilidadPedidoVenta
                 End If
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
+                ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Finally
                 Me.Cursor = Cursors.Default
                 MyBase.RecordsState = Cyrinex.Expertis.Engine.UI.RecordsState.Locking
@@ -305,7 +306,7 @@ Public Class DisponibilidadPedidoVenta
             ' The user's NPedido key is kept last, after the fixed keys.
             CType(Me.Grid, GridEX).RootTable.SortKeys.Add(SortPedido)
 
-        Else
+        ElseIf CType(Me.Grid, GridEX).RootTable.SortKeys.Count > 0 Then
             ' With none of the recognised keys, the first key the user set is kept after item and
             ' warehouse.
             Dim SortPrimero As GridEXSortKey = CType(Me.Grid, GridEX).RootTable.SortKeys(0)
