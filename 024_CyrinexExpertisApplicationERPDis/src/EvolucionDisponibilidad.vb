@@ -94,7 +94,9 @@ Public Class EvolucionDisponibilidad
                 Me.mAlmacenes.Rows.InsertAt(rowAlmacen, 1)
                 Me.cboAlmacen.DataSource = Me.mAlmacenes
                 If Len(mDatos.IDAlmacen) = 0 Then
-                    Me.cboAlmacen.SelectedItem = rowAlmacen
+                    For Each mRowView As DataRowView In Me.mAlmacenes.DefaultView
+                        If mRowView.Row Is rowAlmacen Then Me.cboAlmacen.SelectedItem = mRowView
+                    Next
                     Me.mIDAlmacen = CStr(rowAlmacen("IDAlmacen"))
                     Me.ulAlmacen.Text = CStr(rowAlmacen("DescAlmacen"))
                 Else
@@ -118,7 +120,7 @@ Public Class EvolucionDisponibilidad
                         Me.Text &= " - Base del deglose: pedidos de venta pendientes."
                     Case BaseCalculoEvolucionDisponibilidad.PedidoCompra
                         Me.Text &= " - Base del deglose: pedidos de compra pendientes."
-                    Case BaseCalculoEvolucionDisponibilidad.Obras
+                    Case BaseCalculoEvolucionDisponibilidad.Obra
                         Me.Text &= " - Base del deglose: materiales pendientes de expedir."
                 End Select
                 ' This first Calcular sets RecordsState to Modified. That is why the
@@ -156,7 +158,7 @@ Public Class EvolucionDisponibilidad
             Case BaseCalculoEvolucionDisponibilidad.PedidoCompra
                 mEvolDispInfo = ExpertisApp.ExecuteTask(Of Lornezo.Business.Negocio.Disponibilidad.DataEvolDisp, Lornezo.Business.Negocio.EvolucionDisponibilidadInfo) _
                     (AddressOf Lornezo.Business.Negocio.Disponibilidad.EvolucionDisponibilidadPedidoCompra, mDatos)
-            Case BaseCalculoEvolucionDisponibilidad.Obras
+            Case BaseCalculoEvolucionDisponibilidad.Obra
                 mEvolDispInfo = ExpertisApp.ExecuteTask(Of Lornezo.Business.Negocio.Disponibilidad.DataEvolDisp, Lornezo.Business.Negocio.EvolucionDisponibilidadInfo) _
                     (AddressOf Lornezo.Business.Negocio.Disponibilidad.EvolucionDisponibilidadObras, mDatos)
         End Select
