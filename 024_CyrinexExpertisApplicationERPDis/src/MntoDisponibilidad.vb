@@ -181,13 +181,14 @@ Public Class MntoDisponibilidad
                         ' A warehouse passed in that has no row for this article falls back to all
                         ' warehouses.
                         mIDAlmacen = String.Empty
+                    Else
+                        drNew = dt.NewRow
+                        drNew.Item("IDAlmacen") = String.Empty
+                        drNew.Item("DescAlmacen") = "Todos los almacenes"
+                        ' InsertAt at position 1 puts the row after the first warehouse. On an empty
+                        ' table the row is appended instead.
+                        dt.Rows.InsertAt(drNew, 1)
                     End If
-                    drNew = dt.NewRow
-                    drNew.Item("IDAlmacen") = String.Empty
-                    drNew.Item("DescAlmacen") = "Todos los almacenes"
-                    ' InsertAt at position 1 puts the row after the first warehouse. On an empty
-                    ' table the row is appended instead.
-                    dt.Rows.InsertAt(drNew, 1)
                 End If
                 If Length(mIDAlmacen) = 0 Then
                     drNew = dt.NewRow
@@ -296,9 +297,8 @@ Public Class MntoDisponibilidad
                 f.Add(New InListFilterItem("IDArticulo", strIDComponenteList, FilterType.String))
                 If Len(mIDAlmacen) > 0 Then
                     f.Add(New StringFilterItem("IDAlmacen", mIDAlmacen))
-                Else
-                    f.Add(New DateFilterItem("FechaEntrega", FilterOperator.LessThanOrEqual, clbFecha.Value))
                 End If
+                f.Add(New DateFilterItem("FechaEntrega", FilterOperator.LessThanOrEqual, clbFecha.Value))
                 Dim DE As New DataEngine
                 grxPCMP.DataSource = DE.Filter("vFrmMntoDispPedidosCompra", f, Nothing, Nothing, False, False)
             Else
@@ -492,8 +492,9 @@ Public Class MntoDisponibilidad
     Private Sub grxPedidoVentaPendiente_GetChildList(sender As Object, e As Janus.Windows.GridEX.GetChildListEventArgs) _
         Handles grxPedidoVentaPendiente.GetChildList
         If Not grxPedidoVentaPendiente.DataSource Is Nothing Then
-            Dim ds As DataSet = CType(grxPedidoVentaPendiente.DataSource, DataSet)
-            Dim dt As DataTable = ds.Tables.Item("TransporteVentaLinea")
+            Dim ds As DataSet = CType(grxPedidoVentaPendiente.DataSource, DataTable).DataSet
+            Dim dt As DataTable = Nothing
+            If ds IsNot Nothing Then dt = ds.Tables.Item("TransporteVentaLinea")
             If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
                 ' Vamos a aplicar un filtro para que no muestre todos los transportes
                 Dim dv As New DataView(dt)
