@@ -17,7 +17,11 @@ Partial Public Class BdgMntoDAAS
     ''' country code plus office code.
     ''' </summary>
     Protected Overridable Sub cmbCodigoAduanaDespachoIntra_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCodigoAduanaDespachoIntra.Validated
-        cmbCodigoAduanaDespachoIntra.Value = EMCSGeneral.GetCodigoISO() & cmbCodigoAduanaDespachoIntra.Value
+        Dim codigo As String = cmbCodigoAduanaDespachoIntra.Value & String.Empty
+        Dim iso As String = EMCSGeneral.GetCodigoISO() & String.Empty
+        If codigo.Length > 0 AndAlso Not codigo.StartsWith(iso) Then
+            cmbCodigoAduanaDespachoIntra.Value = iso & codigo
+        End If
     End Sub
 
 #End Region
