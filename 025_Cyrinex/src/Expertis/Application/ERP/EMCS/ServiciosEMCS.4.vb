@@ -356,6 +356,7 @@ Partial Public Class ServiciosEMCS
         Dim reference As New Business.EMCS.IE115_DAA_Inter.ReferenceType
         ReDim Preserve references(references.Length)
         references(references.Length - 1) = reference
+        data.ObjetoFirmar.Signature.SignedInfo.Reference = references
         reference.Id = dataSignatureTemp.SignedInfo_Reference_ID
         reference.Type = dataSignatureTemp.SignedInfo_Reference_Type
         reference.URI = dataSignatureTemp.SignedInfo_Reference_URI
@@ -364,11 +365,13 @@ Partial Public Class ServiciosEMCS
         Dim transform As New Business.EMCS.IE115_DAA_Inter.TransformType
         ReDim Preserve transforms(transforms.Length)
         transforms(transforms.Length - 1) = transform
+        reference.Transforms = transforms
         transform.Algorithm = dataSignatureTemp.SignedInfo_Reference_Transforms_Algorithm
         ReDim transform.Items(-1)
         Dim items() As Object = transform.Items
         ReDim Preserve items(items.Length)
         items(items.Length - 1) = dataSignatureTemp.SignedInfo_Reference_Transforms_Item0
+        transform.Items = items
         reference.DigestMethod = New Business.EMCS.IE115_DAA_Inter.DigestMethodType
         reference.DigestMethod.Algorithm = dataSignatureTemp.SignedInfo_Reference_DigestMethod_Algorithm
         reference.DigestValue = dataSignatureTemp.SignedInfo_Reference_DigestValue
@@ -383,6 +386,7 @@ Partial Public Class ServiciosEMCS
         Dim signatureObject As New Business.EMCS.IE115_DAA_Inter.ObjectType
         ReDim Preserve signatureObjects(signatureObjects.Length)
         signatureObjects(signatureObjects.Length - 1) = signatureObject
+        data.ObjetoFirmar.Signature.Object = signatureObjects
         signatureObject.Encoding = dataSignatureTemp.ObjectType_Encoding
         signatureObject.Id = dataSignatureTemp.ObjectType_ID
         signatureObject.MimeType = dataSignatureTemp.ObjectType_MimeType
