@@ -49,6 +49,7 @@ Namespace Expertis.Application.ERP.EMCS
                 ' and the new element goes to index Length - 1, which is 0.
                 ReDim Preserve ArrayReference(ArrayReference.Length)
                 ArrayReference(ArrayReference.Length - 1) = ReferenceNuevo
+                data.ObjetoFirmar.Signature.SignedInfo.Reference = ArrayReference
                 ReferenceNuevo.Id = DSignature.SignedInfo_Reference_ID
                 ReferenceNuevo.Type = DSignature.SignedInfo_Reference_Type
                 ReferenceNuevo.URI = DSignature.SignedInfo_Reference_URI
@@ -62,12 +63,14 @@ Namespace Expertis.Application.ERP.EMCS
                 TransformsNuevo = New Business.EMCS.IE815_DAA_Intra.TransformType
                 ReDim Preserve ArrayTransforms(ArrayTransforms.Length)
                 ArrayTransforms(ArrayTransforms.Length - 1) = TransformsNuevo
+                ReferenceNuevo.Transforms = ArrayTransforms
 
                 TransformsNuevo.Algorithm = DSignature.SignedInfo_Reference_Transforms_Algorithm
                 ReDim TransformsNuevo.Items(-1)
                 Dim ArrayItems() As Object = TransformsNuevo.Items
                 ReDim Preserve ArrayItems(ArrayItems.Length)
                 ArrayItems(ArrayItems.Length - 1) = DSignature.SignedInfo_Reference_Transforms_Item0
+                TransformsNuevo.Items = ArrayItems
 
 
                 'Bloque DigestMethod
@@ -95,6 +98,7 @@ Namespace Expertis.Application.ERP.EMCS
                 ObjectNuevo = New Business.EMCS.IE815_DAA_Intra.ObjectType
                 ReDim Preserve ArrayObject(ArrayObject.Length)
                 ArrayObject(ArrayObject.Length - 1) = ObjectNuevo
+                data.ObjetoFirmar.Signature.Object = ArrayObject
 
                 ObjectNuevo.Encoding = DSignature.ObjectType_Encoding
                 ObjectNuevo.Id = DSignature.ObjectType_ID
@@ -234,6 +238,7 @@ Namespace Expertis.Application.ERP.EMCS
                 ReferenceNuevo = New Business.EMCS.IE110_DAA_Cancel_Inter.ReferenceType
                 ReDim Preserve ArrayReference(ArrayReference.Length)
                 ArrayReference(ArrayReference.Length - 1) = ReferenceNuevo
+                data.ObjetoFirmar.Signature.SignedInfo.Reference = ArrayReference
                 ReferenceNuevo.Id = DSignature.SignedInfo_Reference_ID
                 ReferenceNuevo.Type = DSignature.SignedInfo_Reference_Type
                 ReferenceNuevo.URI = DSignature.SignedInfo_Reference_URI
@@ -247,12 +252,14 @@ Namespace Expertis.Application.ERP.EMCS
                 TransformsNuevo = New Business.EMCS.IE110_DAA_Cancel_Inter.TransformType
                 ReDim Preserve ArrayTransforms(ArrayTransforms.Length)
                 ArrayTransforms(ArrayTransforms.Length - 1) = TransformsNuevo
+                ReferenceNuevo.Transforms = ArrayTransforms
 
                 TransformsNuevo.Algorithm = DSignature.SignedInfo_Reference_Transforms_Algorithm
                 ReDim TransformsNuevo.Items(-1)
                 Dim ArrayItems() As Object = TransformsNuevo.Items
                 ReDim Preserve ArrayItems(ArrayItems.Length)
                 ArrayItems(ArrayItems.Length - 1) = DSignature.SignedInfo_Reference_Transforms_Item0
+                TransformsNuevo.Items = ArrayItems
 
 
                 'Bloque DigestMethod
@@ -280,6 +287,7 @@ Namespace Expertis.Application.ERP.EMCS
                 ObjectNuevo = New Business.EMCS.IE110_DAA_Cancel_Inter.ObjectType
                 ReDim Preserve ArrayObject(ArrayObject.Length)
                 ArrayObject(ArrayObject.Length - 1) = ObjectNuevo
+                data.ObjetoFirmar.Signature.Object = ArrayObject
 
                 ObjectNuevo.Encoding = DSignature.ObjectType_Encoding
                 ObjectNuevo.Id = DSignature.ObjectType_ID
