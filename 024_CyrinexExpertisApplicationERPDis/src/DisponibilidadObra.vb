@@ -124,7 +124,7 @@ Public Class DisponibilidadObra
                Me.Grid.RootTable.SortKeys.Add(keyAux)
                Me.Grid.RootTable.SortKeys.Add(keyF)
                Me.Grid.RootTable.SortKeys.Add(keyObra)
-           Else
+           ElseIf Me.Grid.RootTable.SortKeys.Count > 0 Then
                ' For any other column, the user's first sort key is kept after item and
                ' warehouse.
                Dim key As Janus.Windows.GridEX.GridEXSortKey = Me.Grid.RootTable.SortKeys.Item(0)
