@@ -252,7 +252,7 @@ Public Class DisponibilidadPedidoCompra
             CType(Grid, GridEX).RootTable.SortKeys.Add(cc2)
             CType(Grid, GridEX).RootTable.SortKeys.Add(cc4)
             CType(Grid, GridEX).RootTable.SortKeys.Add(cc6)
-        Else
+        ElseIf CType(Grid, GridEX).RootTable.SortKeys.Count > 0 Then
             ' Any other column keeps only the first current key.
             cc5 = CType(CType(Grid, GridEX).RootTable.SortKeys(0), Janus.Windows.GridEX.GridEXSortKey)
             CType(Grid, GridEX).RootTable.SortKeys.Clear()
