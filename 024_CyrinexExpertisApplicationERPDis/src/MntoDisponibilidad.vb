@@ -197,7 +197,9 @@ Public Class MntoDisponibilidad
                     dt.Rows.InsertAt(drNew, 1)
                     ' Picking the "all" row updates mIDAlmacen through ValueChanged. Refreshing is
                     ' left to the caller, because the loading flag is set.
-                    cboAlmacen.SelectedItem = drNew
+                    For Each drv As DataRowView In dt.DefaultView
+                        If drv.Row Is drNew Then cboAlmacen.SelectedItem = drv
+                    Next
                 Else
                     cboAlmacen.Value = mIDAlmacen
                 End If
