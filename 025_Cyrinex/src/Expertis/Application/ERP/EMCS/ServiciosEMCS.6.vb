@@ -67,7 +67,7 @@ Namespace Expertis.Application.ERP.EMCS
             With data.ObjetoFirmar.Signature.SignedInfo
                 Dim a_Reference() As Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra.ReferenceType = .Reference
                 Dim o_ReferenceTipo As New Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra.ReferenceType
-                ReDim Preserve a_Reference(a_Reference.Length) : a_Reference(a_Reference.Length - 1) = o_ReferenceTipo
+                ReDim Preserve a_Reference(a_Reference.Length) : a_Reference(a_Reference.Length - 1) = o_ReferenceTipo : .Reference = a_Reference
                 o_ReferenceTipo.Id = ds.SignedInfo_Reference_ID
                 o_ReferenceTipo.Type = ds.SignedInfo_Reference_Type
                 o_ReferenceTipo.URI = ds.SignedInfo_Reference_URI
@@ -78,13 +78,13 @@ Namespace Expertis.Application.ERP.EMCS
                 With o_ReferenceTipo
                     Dim a_Transforms() As Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra.TransformType = .Transforms
                     Dim o_TransformTipo As New Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra.TransformType
-                    ReDim Preserve a_Transforms(a_Transforms.Length) : a_Transforms(a_Transforms.Length - 1) = o_TransformTipo
+                    ReDim Preserve a_Transforms(a_Transforms.Length) : a_Transforms(a_Transforms.Length - 1) = o_TransformTipo : .Transforms = a_Transforms
                     o_TransformTipo.Algorithm = ds.SignedInfo_Reference_Transforms_Algorithm
 
                     'Elementos del tipo Transform
                     ReDim o_TransformTipo.Items(-1)
                     Dim a_Items() As Object = o_TransformTipo.Items
-                    ReDim Preserve a_Items(a_Items.Length) : a_Items(a_Items.Length - 1) = ds.SignedInfo_Reference_Transforms_Item0
+                    ReDim Preserve a_Items(a_Items.Length) : a_Items(a_Items.Length - 1) = ds.SignedInfo_Reference_Transforms_Item0 : o_TransformTipo.Items = a_Items
 
                     ' Final del nodo Transforms
 
@@ -114,7 +114,7 @@ Namespace Expertis.Application.ERP.EMCS
             With data.ObjetoFirmar.Signature
                 Dim a_Object() As Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra.ObjectType = .Object
                 Dim o_ObjetctTipeo As New Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra.ObjectType
-                ReDim Preserve a_Object(a_Object.Length) : a_Object(a_Object.Length - 1) = o_ObjetctTipeo
+                ReDim Preserve a_Object(a_Object.Length) : a_Object(a_Object.Length - 1) = o_ObjetctTipeo : .Object = a_Object
 
                 ' Contenido variable del en cada documento, definido por la clase que implementa el interfaz.
 
@@ -279,7 +279,7 @@ Namespace Expertis.Application.ERP.EMCS
             With data.ObjetoFirmar.Signature.SignedInfo
                 Dim a_Reference() As Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.ReferenceType = .Reference
                 Dim o_ReferenceTipo As New Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.ReferenceType
-                ReDim Preserve a_Reference(a_Reference.Length) : a_Reference(a_Reference.Length - 1) = o_ReferenceTipo
+                ReDim Preserve a_Reference(a_Reference.Length) : a_Reference(a_Reference.Length - 1) = o_ReferenceTipo : .Reference = a_Reference
                 o_ReferenceTipo.Id = ds.SignedInfo_Reference_ID
                 o_ReferenceTipo.Type = ds.SignedInfo_Reference_Type
                 o_ReferenceTipo.URI = ds.SignedInfo_Reference_URI
@@ -290,13 +290,13 @@ Namespace Expertis.Application.ERP.EMCS
                 With o_ReferenceTipo
                     Dim a_Transforms() As Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.TransformType = .Transforms
                     Dim o_TransformTipo As New Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.TransformType
-                    ReDim Preserve a_Transforms(a_Transforms.Length) : a_Transforms(a_Transforms.Length - 1) = o_TransformTipo
+                    ReDim Preserve a_Transforms(a_Transforms.Length) : a_Transforms(a_Transforms.Length - 1) = o_TransformTipo : .Transforms = a_Transforms
                     o_TransformTipo.Algorithm = ds.SignedInfo_Reference_Transforms_Algorithm
 
                     'Elementos del tipo Transform
                     ReDim o_TransformTipo.Items(-1)
                     Dim a_Items() As Object = o_TransformTipo.Items
-                    ReDim Preserve a_Items(a_Items.Length) : a_Items(a_Items.Length - 1) = ds.SignedInfo_Reference_Transforms_Item0
+                    ReDim Preserve a_Items(a_Items.Length) : a_Items(a_Items.Length - 1) = ds.SignedInfo_Reference_Transforms_Item0 : o_TransformTipo.Items = a_Items
 
                     ' Final del nodo Transforms
 
@@ -326,7 +326,7 @@ Namespace Expertis.Application.ERP.EMCS
             With data.ObjetoFirmar.Signature
                 Dim a_Object() As Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.ObjectType = .Object
                 Dim o_ObjetctTipeo As New Cyrinex.Expertis.Business.EMCS.IE113_DAA_CambioDest_Inter.ObjectType
-                ReDim Preserve a_Object(a_Object.Length) : a_Object(a_Object.Length - 1) = o_ObjetctTipeo
+                ReDim Preserve a_Object(a_Object.Length) : a_Object(a_Object.Length - 1) = o_ObjetctTipeo : .Object = a_Object
 
                 ' Contenido variable del en cada documento, definido por la clase que implementa el interfaz.
 
