@@ -103,6 +103,24 @@ Imports Cyrinex.Expertis.Engine.UI
         End Try
     End Sub
 
+    ' The signature put on each message before it is sent holds the reference (with its transform
+    ' and item) and the object the signing builds, as the receipt's signature (IE818) does.
+    <Test()> Public Sub LaFirmaDeLosMensajesLlevaSuReferenciaYSuObjeto()
+        Dim servicios As New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS
+        Dim ie815 As IE815_DAA_Intra.CD815AType = servicios.FirmarIE815(New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS.DataFirmarIE815(New IE815_DAA_Intra.CD815AType, Nothing))
+        Assert.AreEqual(1, ie815.Signature.SignedInfo.Reference(0).Transforms(0).Items.Length)
+        Assert.AreEqual(1, ie815.Signature.Object.Length)
+        Dim ie115 As IE115_DAA_Inter.IE115Tipo = servicios.FirmarIE115(New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS.DataFirmarIE115(New IE115_DAA_Inter.IE115Tipo, Nothing))
+        Assert.AreEqual(1, ie115.Signature.SignedInfo.Reference(0).Transforms(0).Items.Length)
+        Assert.AreEqual(1, ie115.Signature.Object.Length)
+        Dim ie110 As IE110_DAA_Cancel_Inter.IE110Tipo = servicios.FirmarIE110(New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS.DataFirmarIE110(New IE110_DAA_Cancel_Inter.IE110Tipo, Nothing))
+        Assert.AreEqual(1, ie110.Signature.SignedInfo.Reference(0).Transforms(0).Items.Length)
+        Assert.AreEqual(1, ie110.Signature.Object.Length)
+        Dim ie810 As IE810_DAA_Cancel_Intra.CD810AType = servicios.FirmarIE810(New Cyrinex.Expertis.Application.ERP.EMCS.ServiciosEMCS.DataFirmarIE810(New IE810_DAA_Cancel_Intra.CD810AType, Nothing))
+        Assert.AreEqual(1, ie810.Signature.SignedInfo.Reference(0).Transforms(0).Items.Length)
+        Assert.AreEqual(1, ie810.Signature.Object.Length)
+    End Sub
+
     <Test()> Public Sub BdgMntoDAASMuestraElDAAConSusLineasYGuardaUnCambio()
         Dim id As New Guid("e7100000-0000-0000-0000-000000000001")
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("BDGDAA"), SimpleMnto)
