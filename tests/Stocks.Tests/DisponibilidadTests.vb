@@ -90,6 +90,19 @@
         Next
     End Sub
 
+    <Test()> Public Sub DisponibilidadDeArticuloEnUnAlmacenSinElArticuloMuestraTodosLosAlmacenesUnaVez()
+        ' The nut has no row in D024A2: the screen falls back to all warehouses, listed once and chosen.
+        Dim ht As New Hashtable
+        ht("IDArticulo") = "D024-TUER"
+        ht("IDAlmacen") = "D024A2"
+        ht("Fecha") = Fecha
+        Dim form As Form = Nothing
+        Ayudas.SinMensajes(Sub() form = ExpertisApp.OpenForm("DISP", Nothing, ht))
+        Dim almacenes As DataTable = DirectCast(Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboAlmacen").DataSource, DataTable)
+        Assert.AreEqual(1, almacenes.Select("IDAlmacen = ''").Length)
+        Assert.AreEqual("Todos los almacenes", Ayudas.Control(Of System.Windows.Forms.Control)(form, "ulAlmacen").Text)
+    End Sub
+
     <Test()> Public Sub KitDisponibleSegunSusComponentes()
         Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Disponibilidad.DataCalcNecKit, DataTable)(AddressOf Disponibilidad.CalcularDisponibilidadKitMP,
                                                          New Disponibilidad.DataCalcNecKit("D024-KIT", Fecha, Nothing))
