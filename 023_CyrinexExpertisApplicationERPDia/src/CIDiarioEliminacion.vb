@@ -153,12 +153,12 @@ Public Class CIDiarioEliminacion
                 ' IDEmpresaConsolidacion equals the combo text.
                 If Not IsDBNull(cboEmpresaConsolidacion.Value) AndAlso Not CType(cboEmpresaConsolidacion.Value, Guid).Equals(Guid.Empty) Then
                     flt.Add(New GuidFilterItem("IDBBDDConsolidacion", FilterOperator.Equal, cboEmpresaConsolidacion.Value))
-                End If
 
-                Dim flt2 As New Filter
-                flt2.Add(New IsNullFilterItem("IDBBDDConsolidacion"))
-                flt2.Add(New StringFilterItem("IDEmpresaConsolidacion", FilterOperator.Equal, cboEmpresaConsolidacion.Text))
-                flt.Add(flt2)
+                    Dim flt2 As New Filter
+                    flt2.Add(New IsNullFilterItem("IDBBDDConsolidacion"))
+                    flt2.Add(New StringFilterItem("IDEmpresaConsolidacion", FilterOperator.Equal, cboEmpresaConsolidacion.Text))
+                    flt.Add(flt2)
+                End If
 
                 e.Filter.Add(flt)
 
