@@ -269,7 +269,7 @@ Public Class MntoAsientoPredeter
             ' The amount handed on is signed: a debit stays positive and a credit becomes
             ' negative. With ImpDebe 0 and ImpHaber 150 it is -150. When ImpDebe is non-zero,
             ' ImpHaber is ignored.
-            If jngAsientoPredeterLinea.Value("ImpDebe") <> 0 Then dblImporte = jngAsientoPredeterLinea.Value("ImpDebe") Else dblImporte = -1 * jngAsientoPredeterLinea.Value("ImpHaber")
+            If Nz(jngAsientoPredeterLinea.Value("ImpDebe"), 0) <> 0 Then dblImporte = jngAsientoPredeterLinea.Value("ImpDebe") Else dblImporte = -1 * Nz(jngAsientoPredeterLinea.Value("ImpHaber"), 0)
             ' Only lines whose IDLinea is non-zero have their breakdown recomputed.
             If Nz(jngAsientoPredeterLinea.Value("IDLinea"), Nothing) <> 0 Then
                 Select Case e.Column.Key
