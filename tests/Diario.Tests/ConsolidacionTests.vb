@@ -63,6 +63,20 @@
         CollectionAssert.AreEquivalent(eliminadas.AsEnumerable.Select(Function(r) CStr(r("IDApunte"))), ids)
     End Sub
 
+    ' With the query's limit on and only the company's year chosen (no company), the elimination
+    ' journal still lists the eliminated lines: no company condition is applied.
+    <Test()> Public Sub ElDiarioDeEliminacionSinEmpresaMuestraLasLineasDelEjercicio()
+        Dim form As CIMnto = CType(Pantallas.Abrir("CIDI_ELI"), CIMnto)
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboEjercicioConsolidacion").Value = EjercicioEmpresa
+        Pantallas.Campo(Of NumericTextBox)(form, "fwiImpApunteDesde").Value = 0
+        Pantallas.Campo(Of NumericTextBox)(form, "fwiImpApunteHasta").Value = 0
+        Dim tabs As Janus.Windows.UI.Tab.UITab = Pantallas.Campo(Of Janus.Windows.UI.Tab.UITab)(form, "tbsEjercicio")
+        Pantallas.SinMensajes(Sub() tabs.SelectedTab = tabs.TabPages(Eliminacion))
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Dim ids As List(Of String) = Pantallas.Columna(Pantallas.Campo(Of GridEX)(form, "Grid"), "IDApunte")
+        CollectionAssert.AreEquivalent(Lineas(Eliminacion, EjercicioEmpresa).AsEnumerable.Select(Function(r) CStr(r("IDApunte"))), ids)
+    End Sub
+
     ' The dialog's process on the group year: the master's company years (Actualizar ticked) are
     ' checked, the elimination year reverses the company's intercompany sales, and the group year's
     ' journal takes the company's lines again, new, and the elimination year's at 100%; the

@@ -240,6 +240,38 @@
         Assert.AreEqual(6, simulados.Rows.Count)
     End Sub
 
+    ' The simulation's list of unbalanced entries: the predefined purchase simulated, its credit line
+    ' moved to the next entry number, leaves two one-line entries, each listed under its own number
+    ' with its own imbalance (250 and -250).
+    <Test()> Public Sub LosDescuadresDeLaSimulacionListanCadaAsientoConSuImporte()
+        Dim info As New DataSimulacionContableInfoPredefinido("DIACOMP", CDate("2024-02-10"), Cyrinex.Expertis.Business.BusinessEnum.enumDiarioTipoApunte.Manual)
+        info.IDEjercicio = Ejercicio
+        info.Caption = "Simulación Contable - ASIENTO PREDEFINIDO -"
+        Dim form As Form = Nothing
+        CollectionAssert.IsEmpty(Pantallas.Responder(Sub() form = ExpertisApp.OpenForm("CISIMUCONT", Nothing, info, Nothing), DialogResult.OK))
+        Dim simulados As DataTable = CType(Pantallas.Campo(Of GridEX)(form, "Grid").DataSource, DataTable)
+        Dim haber As DataRow = simulados.AsEnumerable.First(Function(r) CDbl(r("ImpApunteA")) < 0)
+        Dim nAsiento As Integer = CInt(haber("NAsiento"))
+        haber("NAsiento") = nAsiento + 1
+        form.GetType().GetMethod("CrearGridDescuadres", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing)
+        Dim descuadres As DataTable = CType(Pantallas.Campo(Of GridEX)(form, "jngDescuadres").DataSource, DataTable)
+        Assert.AreEqual(2, descuadres.Rows.Count)
+        Assert.AreEqual(250, CDbl(descuadres.Select("NAsiento = " & nAsiento)(0)("Descuadre")), 0.001)
+        Assert.AreEqual(-250, CDbl(descuadres.Select("NAsiento = " & (nAsiento + 1))(0)("Descuadre")), 0.001)
+    End Sub
+
+    ' The journal's entry range: "from 9" with "to 10" already given keeps 10 (entry numbers, not
+    ' texts, are compared).
+    <Test()> Public Sub ElAsientoDesdeNoAcortaUnHastaMayor()
+        Dim diario As Form = Pantallas.Abrir("CIDIARIO")
+        Dim desde As System.Windows.Forms.Control = Pantallas.Campo(Of System.Windows.Forms.Control)(diario, "fwiAsientoDesde")
+        Dim hasta As System.Windows.Forms.Control = Pantallas.Campo(Of System.Windows.Forms.Control)(diario, "fwiAsientoHasta")
+        hasta.Text = "10"
+        desde.Text = "9"
+        Pantallas.SinMensajes(Sub() Pantallas.Salir(desde))
+        Assert.AreEqual("10", hasta.Text)
+    End Sub
+
     ' The trial balance of the year: the bank takes the 1000 on the debit side, the sales the 1000 on
     ' the credit side, and group 5 adds up its accounts.
     <Test()> Public Sub LasSumasYSaldosSumanDebeYHaberPorCuentaYMayor()
