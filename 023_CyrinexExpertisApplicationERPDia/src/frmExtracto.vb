@@ -144,15 +144,15 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         Protected Overridable Sub fwiCuentaDesde_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles fwiCuentaDesde.Validated
             fwiCuentaDesde.Text = CommonMembers.PuntoPorCero(fwiCuentaDesde.Text, fwiCuentaDesde.MaxLength, mstrEjercicioActual)
             If Len(fwiCuentaDesde.Text) > 0 Then
-                ' This runs after Validating has already compared Desde with the old Hasta. It
-                ' then overwrites any Hasta entered earlier, so the range becomes a single account
+                ' This overwrites any Hasta entered earlier, so the range becomes a single account
                 ' until Hasta is changed.
                 fwiCuentaHasta.Text = fwiCuentaDesde.Text
             End If
         End Sub
 
         Protected Overridable Sub fwiCuentaDesde_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaDesde.Validating
-            e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaHasta.Text)
+            ' Validated copies Desde into Hasta, so the range is checked against that value.
+            e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaDesde.Text)
         End Sub
 
         Protected Overridable Sub fwiCuentaHasta_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaHasta.Validating
