@@ -127,9 +127,7 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End Sub
 
         Protected Overridable Sub fwiCuentaDesde_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles fwiCuentaDesde.Validated
-            ' The account is expanded with the exercise's digit count before being copied. Because
-            ' Validating runs before Validated, the order check compared the old Hasta, not this
-            ' copy.
+            ' The account is expanded with the exercise's digit count before being copied.
             Me.fwiCuentaDesde.Text = CommonMembers.PuntoPorCero(Me.fwiCuentaDesde.Text, Me.fwiCuentaDesde.MaxLength, mstrEjercicioActual)
             If Len(fwiCuentaDesde.Text) > 0 Then
                 ' Any non-empty Desde overwrites Hasta, so the range defaults to a single account.
@@ -139,7 +137,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End Sub
 
         Protected Overridable Sub fwiCuentaDesde_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles fwiCuentaDesde.Validating
-            e.Cancel = Not Me.ValidarCuentas(Me.fwiCuentaDesde.Text, Me.fwiCuentaHasta.Text)
+            ' Validated copies Desde into Hasta, so the range is checked against that value.
+            e.Cancel = Not Me.ValidarCuentas(Me.fwiCuentaDesde.Text, Me.fwiCuentaDesde.Text)
         End Sub
 
         Protected Overridable Sub fwiCuentaHasta_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles fwiCuentaHasta.Validating
