@@ -83,7 +83,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End Sub
 
         Private Sub fwiCentroGDesde_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCentroGDesde.Validating
-            e.Cancel = Not ValidarCentrosG(fwiCentroGDesde.Text, fwiCentroGHasta.Text)
+            ' Validated copies Desde into Hasta, so the range is checked against that value.
+            e.Cancel = Not ValidarCentrosG(fwiCentroGDesde.Text, fwiCentroGDesde.Text)
         End Sub
 
         Private Function ValidarCentrosG(ByVal strCentroGDesde As String, ByVal strCentroGHasta As String) As Boolean
@@ -104,8 +105,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End Function
 
         ''' <summary>
-        ''' Validating has already checked the old Hasta by the time this runs. Any non-empty Desde
-        ''' then overwrites Hasta, so Desde "A1" with Hasta "B2" leaves Hasta as "A1".
+        ''' Any non-empty Desde overwrites Hasta, so Desde "A1" with Hasta "B2" leaves Hasta as
+        ''' "A1".
         ''' </summary>
         Private Sub fwiCentroGDesde_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles fwiCentroGDesde.Validated
             If Len(fwiCentroGDesde.Text) > 0 Then
@@ -118,7 +119,8 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
         End Sub
 
         Private Sub fwiCentroDesde_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCentroDesde.Validating
-            e.Cancel = Not ValidarCentros(fwiCentroDesde.Text, fwiCentroHasta.Text)
+            ' Validated copies Desde into Hasta, so the range is checked against that value.
+            e.Cancel = Not ValidarCentros(fwiCentroDesde.Text, fwiCentroDesde.Text)
         End Sub
 
         Private Function ValidarCentros(ByVal strCentroDesde As String, ByVal strCentroHasta As String) As Boolean
