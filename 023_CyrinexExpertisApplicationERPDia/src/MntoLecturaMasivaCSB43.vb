@@ -101,8 +101,8 @@ Public Class MntoLecturaMasivaCSB43
         vlPathDestino = Parametros.CSB43PathFicheroDestino
 
         ' The folders are created when absent so that GetFiles does not fail on a missing folder.
-        If Not IO.Directory.Exists(vlPathOrigen) Then IO.Directory.CreateDirectory(vlPathOrigen)
-        If Not IO.Directory.Exists(vlPathDestino) Then IO.Directory.CreateDirectory(vlPathDestino)
+        If [Global].Length(vlPathOrigen) > 0 AndAlso Not IO.Directory.Exists(vlPathOrigen) Then IO.Directory.CreateDirectory(vlPathOrigen)
+        If [Global].Length(vlPathDestino) > 0 AndAlso Not IO.Directory.Exists(vlPathDestino) Then IO.Directory.CreateDirectory(vlPathDestino)
 
         txtPathOrigen.Text = vlPathOrigen
         txtPathDestino.Text = vlPathDestino
