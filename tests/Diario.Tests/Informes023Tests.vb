@@ -120,4 +120,61 @@
         End Try
     End Sub
 
+    ' The trial balance with opening amounts (LBALSYSAP) by cost centre: the centre's row of the bank
+    ' carries its 100 as a net amount with no opening debit or credit, so the report prints it once,
+    ' as the debit, with a debit balance of 100 and no opening amount.
+    <Test()> Public Sub SumasYSaldosConAperturaDanElImporteDelCentroUnaSolaVez()
+        Dim balance As New DataTable
+        For Each c As String In {"Cuenta", "DescCuenta", "IDCentroCoste"}
+            balance.Columns.Add(c, GetType(String))
+        Next
+        For Each c As String In {"ImporteA", "DebeA", "HaberA", "DebeB", "HaberB"}
+            balance.Columns.Add(c, GetType(Double))
+        Next
+        balance.Rows.Add("572000001", "Banco", "ADMMADGEN", 100, 0, 0, 0, 0)
+        Dim ht As New Hashtable
+        ht("Balance") = balance
+        ht("Moneda") = "A"
+        ht("PorCentroCosteChecked") = True
+        Dim informe As DataTable = Nothing
+        Call New Cyrinex.Expertis.Application.ERP.DiarioContable.clsReports().CargarDatos_BalSumasSaldosApertura(informe, ht)
+        Assert.AreEqual(1, informe.Rows.Count)
+        Assert.AreEqual(100, CDbl(informe.Rows(0)("Debe")), 0.001)
+        Assert.AreEqual(0, CDbl(Nz(informe.Rows(0)("DebeApertura"), 0)), 0.001)
+        Assert.AreEqual(100, CDbl(informe.Rows(0)("Deudor")), 0.001)
+    End Sub
+
+    ' The NIIF trial balance (tax year against NIIF year): the bank has 100 on the tax side and 150 in
+    ' NIIF, so its row shows NIIF 150 and 50 of asset difference; the sales have no tax amount and
+    ' -40 in NIIF, so they get a row of their own with 40 of liability difference, and the bank's row
+    ' keeps its own NIIF amount.
+    <Test()> Public Sub SumasYSaldosNIIFDanACadaCuentaSuImporteYSuDiferencia()
+        Dim tributario As DataTable = Nothing, niif As DataTable = Nothing
+        For Each t As DataTable In {New DataTable, New DataTable}
+            t.Columns.Add("Cuenta", GetType(String))
+            t.Columns.Add("DescCuenta", GetType(String))
+            For Each c As String In {"DebeA", "HaberA", "DebeB", "HaberB"}
+                t.Columns.Add(c, GetType(Double))
+            Next
+            If tributario Is Nothing Then tributario = t Else niif = t
+        Next
+        tributario.Rows.Add("572000001", "Banco", 100, 0, 100, 0)
+        tributario.Rows.Add("700000001", "Ventas", 0, 0, 0, 0)
+        niif.Rows.Add("572000001", "Banco", 150, 0, 150, 0)
+        niif.Rows.Add("700000001", "Ventas", 0, 40, 0, 40)
+        Dim ht As New Hashtable
+        ht("Balance") = niif
+        ht("BalanceTributario") = tributario
+        ht("Moneda") = "A"
+        Dim informe As DataTable = Nothing
+        Call New Cyrinex.Expertis.Application.ERP.DiarioContable.clsReports().CargarDatos_BalSumasSaldosNIIF(informe, ht)
+        Dim banco As DataRow = informe.Select("Cuenta = '572000001'").Single()
+        Assert.AreEqual(150, CDbl(banco("CantidadNIIF")), 0.001)
+        Assert.AreEqual(50, CDbl(banco("CantidadAID")), 0.001)
+        Dim ventas As DataRow = informe.Select("Cuenta = '700000001'").Single()
+        Assert.AreEqual(-40, CDbl(ventas("CantidadNIIF")), 0.001)
+        Assert.AreEqual(40, CDbl(ventas("CantidadPID")), 0.001)
+        Assert.AreEqual(0, CDbl(Nz(ventas("CantidadAID"), 0)), 0.001)
+    End Sub
+
 End Class
