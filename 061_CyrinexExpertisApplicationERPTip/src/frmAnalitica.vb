@@ -299,7 +299,7 @@ Public Class frmAnalitica
 
         Dim dblPorcentaje As Double
         dblPorcentaje = SumaPorcentaje()
-        lblPorcentajeAsignado.Text = dblPorcentaje
+        lblPorcentajeAsignado.Text = Format(dblPorcentaje, "#,0.00") & " %"
         jsGrid.Columns("Porcentaje").DefaultValue = xRound(100 - dblPorcentaje, 2)
 
     End Sub
@@ -360,25 +360,25 @@ Public Class frmAnalitica
                 drCentro("IDCentroCoste") = dr("IDCentroCoste")
                 drCentro("DescCentroCoste") = "Desc. Centro: " & dr("IDCentroCoste")
                 If MIntNiveles >= 1 Then
-                    ' Each Substring needs the code to be at least 3 × MIntNiveles characters
-                    ' long. A shorter code throws ArgumentOutOfRangeException.
-                    drCentro("IDAnalitica1") = drCentro("IDCentroCoste").Substring(0, 3)
+                    ' A code shorter than 3 × MIntNiveles characters leaves the missing levels
+                    ' short or empty.
+                    drCentro("IDAnalitica1") = Mid(drCentro("IDCentroCoste"), 1, 3)
                 End If
 
                 If MIntNiveles >= 2 Then
-                    drCentro("IDAnalitica2") = drCentro("IDCentroCoste").Substring(3, 3)
+                    drCentro("IDAnalitica2") = Mid(drCentro("IDCentroCoste"), 4, 3)
                 End If
 
                 If MIntNiveles >= 3 Then
-                    drCentro("IDAnalitica3") = drCentro("IDCentroCoste").Substring(6, 3)
+                    drCentro("IDAnalitica3") = Mid(drCentro("IDCentroCoste"), 7, 3)
                 End If
 
                 If MIntNiveles >= 4 Then
-                    drCentro("IDAnalitica4") = drCentro("IDCentroCoste").Substring(9, 3)
+                    drCentro("IDAnalitica4") = Mid(drCentro("IDCentroCoste"), 10, 3)
                 End If
 
                 If MIntNiveles >= 5 Then
-                    drCentro("IDAnalitica5") = drCentro("IDCentroCoste").Substring(12, 3)
+                    drCentro("IDAnalitica5") = Mid(drCentro("IDCentroCoste"), 13, 3)
                 End If
 
                 dtCentroCosteAnalitica.Rows.Add(drCentro)
@@ -647,8 +647,9 @@ Public Class frmAnalitica
         mblnTieneAnalitica = False
         If Not jsGrid.DataSource Is Nothing AndAlso jsGrid.RowCount > 0 Then
             mblnTieneAnalitica = True
-            ' The sum must equal exactly 100, or nothing is saved and the dialog stays open.
-            If SumaPorcentaje() <> 100 Then
+            ' The sum rounded to two decimals must equal 100, or nothing is saved and the dialog
+            ' stays open.
+            If xRound(SumaPorcentaje(), cn_DECIMALES_PORCENTAJE) <> 100 Then
                 ExpertisApp.GenerateMessage("El desglose analítico debe ser el 100 %.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
