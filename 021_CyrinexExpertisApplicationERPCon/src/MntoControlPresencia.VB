@@ -158,6 +158,7 @@ Public Class MntoControlPresencia
         If DlgDatos.ShowDialog = DialogResult.OK Then
             TxtOperario.Text = DlgDatos.Codigo
         End If
+        DlgDatos.Dispose()
     End Sub
 
     Protected Overridable Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
@@ -269,6 +270,7 @@ Public Class MntoControlPresencia
         If DlgDatos.ShowDialog = DialogResult.OK Then
             TxtMotivoAusencia.Text = DlgDatos.Codigo
         End If
+        DlgDatos.Dispose()
     End Sub
 
     Protected Overridable Sub BtnTecladoHoraEntrada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTecladoHoraEntrada.Click
@@ -280,6 +282,7 @@ Public Class MntoControlPresencia
                                     CInt(Strings.Left(DlgDatos.Codigo, 2)), CInt(Strings.Right(DlgDatos.Codigo, 2)), Today.Second)
             ClbHoraEntrada.Value = DateEntrada
         End If
+        DlgDatos.Dispose()
     End Sub
 
     Protected Overridable Sub GrdOperarios_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdOperarios.DoubleClick
