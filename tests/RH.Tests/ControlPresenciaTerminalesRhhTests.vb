@@ -64,4 +64,19 @@
         Assert.IsFalse(CBool(dt.Rows(1)("Entrada")))
     End Sub
 
+    ''' <summary>A 4-digit PIN of no operator on the PIN terminal clears the box and says so once.</summary>
+    <Test()> Public Sub UnPinQueNoExisteSeAvisaUnaSolaVez()
+        Dim form As Form = Pantallas.Abrir("MNTOCONTROLPRESPIN")
+        Try
+            Dim avisos As Func(Of Integer) = Function() Application.OpenForms.Cast(Of Form)().Count(Function(f) f.GetType().Name = "frmMessages")
+            Dim antes As Integer = avisos()
+            Dim caja As System.Windows.Forms.TextBox = Pantallas.Campo(Of System.Windows.Forms.TextBox)(form, "TxtOperario")
+            caja.Text = "0000"
+            Assert.AreEqual("", caja.Text)
+            Assert.AreEqual(antes + 1, avisos())
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
 End Class
