@@ -118,6 +118,42 @@
         End Try
     End Sub
 
+    ' A file that is no image, picked through "all files" for a logo, is refused with a message and
+    ' leaves the slot as it was.
+    <Test()> Public Sub UnFicheroQueNoEsImagenNoCambiaElLogo()
+        Dim fichero As String = IO.Path.Combine(IO.Path.GetTempPath(), "logo-" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllText(fichero, "no es una imagen")
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("DATOSEMPRESA"), SimpleMnto)
+        Try
+            Dim logo1 As Object = Campo(Of Object)(form, "CtrlLogo1")
+            Dim textos As List(Of String) = Pantallas.Responder(
+                Sub() Campo(Of Cyrinex.Expertis.Engine.UI.Button)(logo1, "BtnSelLogo").PerformClick(),
+                Function(f As Form, texto As String)
+                    Dim controles As List(Of Control) = Todos(f)
+                    Dim nombre As System.Windows.Forms.ComboBox = controles.OfType(Of System.Windows.Forms.ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(System.Windows.Forms.ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                    If nombre IsNot Nothing Then
+                        nombre.Text = fichero
+                        controles.OfType(Of System.Windows.Forms.Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                    End If
+                    Return DialogResult.OK
+                End Function)
+            Assert.AreEqual(3, textos.Count, String.Join(" | ", textos))
+            Assert.IsNull(Campo(Of System.Drawing.Image)(logo1, "ImageLogo"))
+        Finally
+            ShellSession.CloseForms()
+            IO.File.Delete(fichero)
+        End Try
+    End Sub
+
+    Private Shared Function Todos(ByVal c As Control) As List(Of Control)
+        Dim lista As New List(Of Control)
+        For Each hijo As Control In c.Controls
+            lista.Add(hijo)
+            lista.AddRange(Todos(hijo))
+        Next
+        Return lista
+    End Function
+
     <Test()> Public Sub CalendarioEmpresaMuestraSusDiasYGuardaLosCambiados()
         Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("CALEMPRESA"), SimpleMnto)
         Dim calendario As New Cyrinex.Expertis.Business.General.CalendarioEmpresa
