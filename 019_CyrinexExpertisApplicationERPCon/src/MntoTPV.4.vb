@@ -38,6 +38,8 @@ Partial Public Class MntoTPV
     ''' Configura los botones asociados a las categorias
     ''' </summary>
     Protected Overridable Sub ConfigureCategoriesButtons()
+        DisposeButtons(Me.FlowArticleButtons)
+        DisposeButtons(Me.FlowCategoriesButtons)
         Me.FlowArticleButtons.Controls.Clear()
         Me.FlowCategoriesButtons.Controls.Clear()
 
@@ -149,6 +151,8 @@ Partial Public Class MntoTPV
     ''' <param name="IntOrigen">Origen</param>
     Protected Overridable Sub CategoriesButtonClick(ByVal StrID As String, ByVal IntOrigen As Integer)
 
+        DisposeButtons(Me.FlowArticleButtons)
+        DisposeButtons(Me.FlowCategoriesButtons)
         Me.FlowArticleButtons.Controls.Clear()
         Me.FlowCategoriesButtons.Controls.Clear()
 
@@ -197,11 +201,6 @@ Partial Public Class MntoTPV
             If Not Me.MyDataTPV.MActualCateg.Hijos Is Nothing AndAlso Me.MyDataTPV.MActualCateg.Hijos.Count > 0 Then
                 ' Cargar los botones de categorias hijas en la pantalla
                 LoadCategoriesButtons(Me.MyDataTPV.MActualCateg.Hijos)
-            End If
-            'Si es padre desglosa los articulos
-            If Not Me.MyDataTPV.MActualCateg.Articulos Is Nothing AndAlso Me.MyDataTPV.MActualCateg.Articulos.Count > 0 Then
-                ' Cargar los botones de articulos en la pantalla
-                LoadArticleButtons(Me.MyDataTPV.MActualCateg.Articulos)
             End If
         End If
 
@@ -323,6 +322,8 @@ Partial Public Class MntoTPV
         PnlBack.Visible = False
 
         'Retroceder una categoria
+        DisposeButtons(FlowCategoriesButtons)
+        DisposeButtons(FlowArticleButtons)
         FlowCategoriesButtons.Controls.Clear()
         FlowArticleButtons.Controls.Clear()
 
@@ -373,6 +374,22 @@ Partial Public Class MntoTPV
             Return False
         End If
     End Function
+
+    Private Sub DisposeButtons(ByVal panel As System.Windows.Forms.FlowLayoutPanel)
+        For i As Integer = panel.Controls.Count - 1 To 0 Step -1
+            Dim ctl As Control = panel.Controls(i)
+            Dim btn As Cyrinex.Expertis.Engine.UI.Button = TryCast(ctl.Controls("BtnImage"), Cyrinex.Expertis.Engine.UI.Button)
+            Dim img As Image = Nothing
+            Dim fnt As Font = Nothing
+            If Not btn Is Nothing Then
+                img = btn.Image
+                If Not btn.Font Is ctl.Font Then fnt = btn.Font
+            End If
+            ctl.Dispose()
+            If Not img Is Nothing Then img.Dispose()
+            If Not fnt Is Nothing Then fnt.Dispose()
+        Next
+    End Sub
 
     ''' <summary>
     ''' Redimensiona la imagen del Botón
