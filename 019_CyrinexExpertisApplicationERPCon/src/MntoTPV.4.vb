@@ -18,6 +18,10 @@ Partial Public Class MntoTPV
 #Region " Variables "
     'DATOS DE TPV
     'DESGLOSE DE LOTES
+    Private mInTitleFont As New Font("Verdana", 24, FontStyle.Bold)
+    Private mTempFont1 As New Font("Verdana", 7, FontStyle.Bold)
+    Private mTempFont2 As New Font("Verdana", 7)
+    Private mTempFont3 As New Font("Verdana", 16)
 #End Region
 
 #Region " Controles "
@@ -213,6 +217,7 @@ Partial Public Class MntoTPV
     ''' <param name="lstCateg">Lista de categorias</param>
     ''' <returns>Categoria padre</returns>
     Protected Overridable Function SearchBackCategory(ByVal lstCateg As List(Of DataArticleCategories)) As DataArticleCategories
+        If lstCateg Is Nothing Then Return Nothing
         For Each dataCateg As DataArticleCategories In lstCateg
             ' Si se encuentra la categoria retornar la categoria
             If dataCateg.IDCategoria = Me.MyDataTPV.MActualCategID Then
@@ -449,16 +454,16 @@ Partial Public Class MntoTPV
     ''' Configura los tipos de fuente
     ''' </summary>
     Protected Overridable Sub ConfigureFonts()
-        Dim InTitleFont As New Font("Verdana", 24, FontStyle.Bold)
+        Dim InTitleFont As Font = mInTitleFont
         LblMainQuantity.Font = InTitleFont
-        Dim tempFont1 As New Font("Verdana", 7, FontStyle.Bold)
+        Dim tempFont1 As Font = mTempFont1
         LblIVA.Font = tempFont1
-        Dim tempFont2 As New Font("Verdana", 7)
+        Dim tempFont2 As Font = mTempFont2
         LblBI.Font = tempFont2
         lblImpRE.Font = tempFont2
         LblUnits.Font = tempFont2
         cboTarifa.Font = tempFont2
-        Dim tempFont3 As New Font("Verdana", 16)
+        Dim tempFont3 As Font = mTempFont3
         TxtCodigo.Font = tempFont3
     End Sub
 
