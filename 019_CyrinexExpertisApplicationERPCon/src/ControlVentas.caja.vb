@@ -20,9 +20,12 @@ Partial Public Class ControlVentas
         Try
             Dim printer As New Impresora
             printer.Open(1000)
-            printer.Imprimir(Ticket.ToString, String.Empty)
-            printer.Cortar(90)
-            printer.close()
+            Try
+                printer.Imprimir(Ticket.ToString, String.Empty)
+                printer.Cortar(90)
+            Finally
+                printer.close()
+            End Try
         Catch ex As Exception
         End Try
     End Sub
