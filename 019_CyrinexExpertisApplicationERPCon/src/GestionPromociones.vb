@@ -85,11 +85,11 @@ Public Class GestionPromociones
                 drCampo = "QPedida"
                 ' Despite the list name, these are the gift rows of this article and promotion
                 ' line. Delivery notes leave out return lines.
-                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                                         (Not r.IsNull("IDPromocionLinea")) AndAlso r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True)).ToList()
             Case EnumEntidadArticulo.Albaranes
                 drCampo = "QServida"
-                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                                          (Not r.IsNull("IDPromocionLinea")) AndAlso r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
         End Select
 
@@ -250,10 +250,10 @@ Public Class GestionPromociones
         Select Case data.Entidad
             Case EnumEntidadArticulo.Pedidos
                 drCampo = "QPedida"
-                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = True)).ToList()
+                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = True)).ToList()
             Case EnumEntidadArticulo.Albaranes
                 drCampo = "QServida"
-                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
+                drsNoRegaloArt = dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
         End Select
 
         Dim NCantLineasRegalo As Double = 0
@@ -286,9 +286,9 @@ Public Class GestionPromociones
             Case EnumEntidadArticulo.Pedidos
                 ' Paid rows of the article; their total is passed on as the quantity assigned but
                 ' not given.
-                drsLineasArticuloPromocionPlanteables = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = False)).ToList()
+                drsLineasArticuloPromocionPlanteables = dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = False)).ToList()
             Case EnumEntidadArticulo.Albaranes
-                drsLineasArticuloPromocionPlanteables = dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
+                drsLineasArticuloPromocionPlanteables = dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
         End Select
 
 
@@ -345,9 +345,9 @@ Public Class GestionPromociones
                 Select Case data.Entidad
                     Case EnumEntidadArticulo.Pedidos
                         BData("Ticket") = True
-                        DRCantRemove = data.dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = ArticleQuantityToRemove.IDArticulo AndAlso r("Regalo") = False)).ToList()
+                        DRCantRemove = data.dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = ArticleQuantityToRemove.IDArticulo AndAlso r("Regalo") = False)).ToList()
                     Case EnumEntidadArticulo.Albaranes
-                        DRCantRemove = data.dtLineas.AsEnumerable().Where(Function(r) (r("IDArticulo") = ArticleQuantityToRemove.IDArticulo AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
+                        DRCantRemove = data.dtLineas.AsEnumerable().Where(Function(r) (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = ArticleQuantityToRemove.IDArticulo AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))).ToList()
                 End Select
                 If DRCantRemove.Count > 0 Then
                     Dim BDataQ As BusinessData = New BusinessData(DRCantRemove(0))
@@ -483,13 +483,13 @@ Public Class GestionPromociones
         Select Case data.Entidad
             Case EnumEntidadArticulo.Pedidos
                 drs = (From r In dtLineas _
-                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                (r("Regalo") = True)) _
                 Select r _
                 ).ToList()
             Case EnumEntidadArticulo.Albaranes
                 drs = (From r In dtLineas _
-                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                (r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))) _
                 Select r _
                 ).ToList()
@@ -520,14 +520,14 @@ Public Class GestionPromociones
         Select Case data.Entidad
             Case EnumEntidadArticulo.Pedidos
                 drsVnc = (From r In dtLineas _
-                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                (r.IsNull("IDPromocionLinea") AndAlso r("Regalo") = False)) _
                 Order By r(Q) _
                Select r _
                ).ToList()
             Case EnumEntidadArticulo.Albaranes
                 drsVnc = (From r In dtLineas _
-                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                (r.IsNull("IDPromocionLinea") AndAlso r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion"))) _
                 Order By r(Q) _
                Select r _
@@ -578,13 +578,13 @@ Public Class GestionPromociones
                 Select Case data.Entidad
                     Case EnumEntidadArticulo.Pedidos
                         drs = (From r In dtLineas _
-                        Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso (Not r.IsNull("IDPromocionLinea")) AndAlso _
+                        Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso (Not r.IsNull("IDPromocionLinea")) AndAlso _
                         (r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True)) _
                         Select r _
                         ).ToList()
                     Case EnumEntidadArticulo.Albaranes
                         drs = (From r In dtLineas _
-                        Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso (Not r.IsNull("IDPromocionLinea")) AndAlso _
+                        Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso (Not r.IsNull("IDPromocionLinea")) AndAlso _
                         (r("IDPromocionLinea") = dataPromo.IDPromocionLinea AndAlso r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))) _
                         Select r _
                         ).ToList()
@@ -642,13 +642,13 @@ Public Class GestionPromociones
         Select Case data.Entidad
             Case EnumEntidadArticulo.Pedidos
                 drs = (From r In dtLineas _
-                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                (r("Regalo") = True)) _
                 Select r _
                 ).ToList()
             Case EnumEntidadArticulo.Albaranes
                 drs = (From r In dtLineas _
-                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                (r("Regalo") = True AndAlso r.IsNull("IDLineaAlbaranDevolucion"))) _
                 Select r _
                 ).ToList()
@@ -680,13 +680,13 @@ Public Class GestionPromociones
                         Select Case data.Entidad
                             Case EnumEntidadArticulo.Pedidos
                                 drsDesasignar = (From r In dtLineas _
-                                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                                 r("Regalo") = False) _
                                 Select r _
                                 ).ToList()
                             Case EnumEntidadArticulo.Albaranes
                                 drsDesasignar = (From r In dtLineas _
-                                Where (r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
+                                Where (r.RowState <> DataRowState.Deleted AndAlso r("IDArticulo") = dataPromo.IDArticuloPromocion AndAlso _
                                 r("Regalo") = False AndAlso r.IsNull("IDLineaAlbaranDevolucion")) _
                                 Select r _
                                 ).ToList()
