@@ -60,6 +60,28 @@ Imports Cyrinex.Expertis.Engine.UI
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A voucher ticket longer than a page prints page after page and ends: each page goes on from where
+    ''' the one before stopped, rather than starting the file again (issue 85).
+    ''' </summary>
+    <Test()> Public Sub TarjetasYValesImprimeUnValeLargoYTermina()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("TPVTARJETAS"), SimpleMnto)
+        Dim ticket As String = ExpertisApp.Path() & "\" & "AlbaranVtaTPVTicketVale.txt"
+        IO.File.WriteAllText(ticket, String.Join(Environment.NewLine, Enumerable.Range(1, 120).Select(Function(i) "LINEA " & i)), System.Text.Encoding.Default)
+        Dim paginas As Integer = 0
+        Dim e As System.Drawing.Printing.PrintPageEventArgs = Nothing
+        Using hoja As New Bitmap(300, 300), g As Graphics = Graphics.FromImage(hoja)
+            Do
+                e = New System.Drawing.Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 280, 200), New Rectangle(0, 0, 300, 300), New System.Drawing.Printing.PageSettings())
+                form.GetType().GetMethod("PrintPageTicketVale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {Nothing, e})
+                paginas += 1
+            Loop While e.HasMorePages AndAlso paginas < 100
+        End Using
+        IO.File.Delete(ticket)
+        Assert.IsFalse(e.HasMorePages)
+        Assert.Greater(paginas, 1)
+    End Sub
+
     <Test()> Public Sub SolicitudesDeTransferenciaMuestraLaSolicitudYGuardaSuAlmacenDeDestino()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("SOLTRANS"), SimpleMnto)
         form.NavigateToPrimaryKey(New Object() {190201})

@@ -32,6 +32,35 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
         Assert.AreEqual(20, CDbl(linea("Importe")), 0.0001)
     End Sub
 
+    ''' <summary>
+    ''' A net-priced sale of two VAT types (21% with 5.2% surcharge, 10% with 1.4%) for a customer with
+    ''' surcharge: 20 at each type totals 20 + 4.2 + 1.04 + 20 + 2 + 0.28 = 47.52, each type's surcharge
+    ''' counted once (issue 85).
+    ''' </summary>
+    <Test()> Public Sub CajaSumaUnaVezElRecargoDeCadaTipoDeIVA()
+        Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")
+        Pantallas.Control(Of System.Windows.Forms.Control)(form, "TxtCodigo").Text = "2*CAJ019-CAM"
+        Pantallas.SinMensajes(Sub() Pantallas.Control(Of System.Windows.Forms.Button)(form, "BtnAceptar").PerformClick())
+        Dim lineas As DataTable = DirectCast(Pantallas.Campo(Of Grid)(form, "GrdTPV").DataSource, DataTable)
+        Dim linea As DataRow = lineas.Select("IDArticulo = 'CAJ019-CAM'")(0)
+        Dim otra As DataRow = lineas.NewRow()
+        otra.ItemArray = linea.ItemArray
+        For Each c As DataColumn In lineas.PrimaryKey
+            otra(c) = CInt(linea(c)) + 1
+        Next
+        otra("IDTipoIva") = "R019"
+        lineas.Rows.Add(otra)
+        For Each r As DataRow In lineas.Rows
+            r("ImportePVP") = 0
+        Next
+        Dim tipos As DataTable = Pantallas.Campo(Of Caja.DataTPV)(form, "MyDataTPV").MTiposIVA
+        tipos.Select("IDTipoIVA = 'G019'")(0)("IVARE") = 5.2
+        tipos.Select("IDTipoIVA = 'R019'")(0)("IVARE") = 1.4
+        form.CurrentRow("TieneRE") = True
+        Dim total As Double = CDbl(form.GetType().GetMethod("DesglosarImporte", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing))
+        Assert.AreEqual(47.52, total, 0.0001)
+    End Sub
+
     ''' <summary>The till's orders open on a new order of the till C019, its seller and the shop's counter customer, numbered.</summary>
     <Test()> Public Sub PedidosEnCajaEmpiezaUnPedidoDeLaCaja()
         Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPVPV")
