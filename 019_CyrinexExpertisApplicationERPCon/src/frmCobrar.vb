@@ -902,7 +902,7 @@ Public Class frmCobrar
                 dtFormaPago = CType(Me.GrdFormasPago.DataSource, DataTable)
 
                 Dim Filas As DataRow()
-                Filas = dtFormaPago.Select("Entrega > 0")
+                Filas = dtFormaPago.Select("Entrega <> 0")
                 If Filas.Length > 0 Then
                     ExpertisApp.GenerateMessage("Para la devolución en Según Cliente sólo se permite esta forma de pago y no en varias.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     For Each Fila As DataRow In Filas
