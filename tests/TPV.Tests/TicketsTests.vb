@@ -38,6 +38,21 @@ Imports Tickets = Cyrinex.Expertis.Application.ERP.ControlCajaTickets
         StringAssert.EndsWith(Importe(62.5), lineas.First(Function(l) l.StartsWith("RESUMEN TOTAL:")))
     End Sub
 
+    ''' <summary>A session of 12.345,60 in cash: its line and the summary's total print the whole amount, not its first 8 characters.</summary>
+    <Test()> Public Sub ElResumenDelCierreImprimeEnteroUnImporteDeCincoCifras()
+        Dim cierre As Integer = New DataEngine().ExecuteTask(GetType(Cyrinex.Expertis.Business.TPV.General), "GetAutonumericTPV", Nothing)
+        Dim v1 As Integer = Ventas.Nueva(cierre)
+        Ventas.Pago(v1, "EF086", 12345.6, 12345.6)
+
+        Dim info As New Tickets.InfoImprimirTicket With {.IDTPV = "C086", .IDCentroGestion = "TPV086", .DescCentroGestion = "Tienda del centro", .IDCierre = cierre, .FechaResumen = Date.Today}
+        Dim lineas As List(Of String) = Tickets.TicketResumenCierre.ImprimirOPOS(info, True).ToString().Replace(vbCr, "").Split(CChar(vbLf)).ToList()
+
+        Dim efectivo As String = lineas.First(Function(l) l.StartsWith("Efectivo"))
+        StringAssert.EndsWith(" " & Importe(12345.6), efectivo)
+        Assert.AreEqual(40, efectivo.Length, "a line of the roll")
+        StringAssert.EndsWith(" " & Importe(12345.6), lineas.First(Function(l) l.StartsWith("RESUMEN TOTAL:")))
+    End Sub
+
     <Test()> Public Sub ElTicketLlevaSusLineasElTotalElCambioYElIVA()
         Dim ticket As New DataTable
         For Each c As String In {"DescEmpresa", "Direccion", "Telefono", "Cif", "DescCentroGestion", "NAlbaran", "FechaAlbaran", "DescArticulo", "QServida", "PVP", "ImportePVP", "ImpTotal"}
