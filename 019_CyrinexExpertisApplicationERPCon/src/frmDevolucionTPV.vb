@@ -83,7 +83,9 @@ Public Class frmDevolucionTPV
             ' The label is found by its name "Error", so only one is ever added, and it is
             ' removed once lines load.
             If Me.FrmArticulos.Controls.ContainsKey("Error") Then
-                Me.FrmArticulos.Controls.RemoveByKey("Error")
+                Dim fnt As Font = Me.FrmArticulos.Controls("Error").Font
+                Me.FrmArticulos.Controls("Error").Dispose()
+                fnt.Dispose()
             End If
             ' Each line starts unchecked at its full served quantity; AcceptChanges makes
             ' these values the unchanged baseline.
