@@ -1087,17 +1087,25 @@ Public Class frmCobrar
             Dim cBoton As Cyrinex.Expertis.Engine.UI.Button
             For Each cBoton In Me.FlowFormasPago.Controls
                 If cBoton.Controls.Count > 0 Then
-                    cBoton.Controls.Clear()
+                    QuitarEtiquetas(cBoton)
                 End If
             Next
             For Each Control In Me.PnlAceptar.Controls
                 If TypeOf Control Is Cyrinex.Expertis.Engine.UI.Button Then
                     If CType(Control, Cyrinex.Expertis.Engine.UI.Button).Controls.Count > 0 Then
-                        CType(Control, Cyrinex.Expertis.Engine.UI.Button).Controls.Clear()
+                        QuitarEtiquetas(Control)
                     End If
                 End If
             Next
         End If
+    End Sub
+
+    Private Sub QuitarEtiquetas(ByVal c As Control)
+        For i As Integer = c.Controls.Count - 1 To 0 Step -1
+            Dim fnt As Font = c.Controls(i).Font
+            c.Controls(i).Dispose()
+            fnt.Dispose()
+        Next
     End Sub
 
     ''' <summary>
