@@ -228,10 +228,18 @@ Public Class frmAltaDatosCliente
         If e.KeyCode = Keys.ControlKey Then
             For Each Ctrl As Button In Me.PnlButtons.Controls
                 If Ctrl.Controls.Count > 0 Then
-                    Ctrl.Controls.Clear()
+                    QuitarEtiquetas(Ctrl)
                 End If
             Next
         End If
+    End Sub
+
+    Private Sub QuitarEtiquetas(ByVal c As Control)
+        For i As Integer = c.Controls.Count - 1 To 0 Step -1
+            Dim fnt As Font = c.Controls(i).Font
+            c.Controls(i).Dispose()
+            fnt.Dispose()
+        Next
     End Sub
 
     Protected Overridable Sub frmAltaDatosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
