@@ -496,18 +496,18 @@ Public Class frmSaldoFinalCajaTPV
         If e.KeyCode = Keys.ControlKey Then
             For Each Ctrl As Button In Me.PnlButtons.Controls
                 If Ctrl.Controls.Count > 0 Then
-                    Ctrl.Controls.Clear()
+                    QuitarEtiqueta(Ctrl.Controls(0))
                 End If
             Next
 
             If Me.btnOK.Controls.Count > 0 Then
-                Me.btnOK.Controls.Clear()
+                QuitarEtiqueta(Me.btnOK.Controls(0))
             End If
 
             If Me.NtbSaldoFinal.Controls.Count > 0 Then
                 For Each Ctrl As Control In Me.NtbSaldoFinal.Controls
                     If TypeOf Ctrl Is Label Then
-                        Me.NtbSaldoFinal.Controls.Remove(Ctrl)
+                        QuitarEtiqueta(Ctrl)
                         Exit For
                     End If
                 Next
@@ -520,7 +520,7 @@ Public Class frmSaldoFinalCajaTPV
             If Me.GrdFormasPago.Controls.Count > 0 Then
                 For Each Ctrl As Control In Me.GrdFormasPago.Controls
                     If TypeOf Ctrl Is Label Then
-                        Me.GrdFormasPago.Controls.Remove(Ctrl)
+                        QuitarEtiqueta(Ctrl)
                         Exit For
                     End If
                 Next
@@ -529,12 +529,18 @@ Public Class frmSaldoFinalCajaTPV
             If Me.GridFraccion.Controls.Count > 0 Then
                 For Each Ctrl As Control In Me.GridFraccion.Controls
                     If TypeOf Ctrl Is Label Then
-                        Me.GridFraccion.Controls.Remove(Ctrl)
+                        QuitarEtiqueta(Ctrl)
                         Exit For
                     End If
                 Next
             End If
         End If
+    End Sub
+
+    Private Sub QuitarEtiqueta(ByVal lbl As Control)
+        Dim fnt As Font = lbl.Font
+        lbl.Dispose()
+        fnt.Dispose()
     End Sub
 
     Private Sub frmSaldoFinalCajaTPV_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
