@@ -127,6 +127,46 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
     End Sub
 
     ''' <summary>
+    ''' "Devoluciones" at the till on the ticket TK019-1 typed (not picked with the search), returned whole
+    ''' with notes: the full return takes the customer's credit-note counter.
+    ''' </summary>
+    <Test()> Public Sub CajaDevolucionCompletaDeUnTicketTecleadoTomaElContadorDeAbonos()
+        Dim cliente As New Cliente
+        Dim dc As DataTable = cliente.SelOnPrimaryKey("TPV086CLI")
+        dc.Rows(0)("IDContadorAbono") = "AB019"
+        cliente.Update(dc)
+        Try
+            Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")
+            Dim completa As Object = Nothing, contador As String = Nothing, fallo As String = Nothing
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Control(Of System.Windows.Forms.Button)(form, "BtnDevoluciones").PerformClick(),
+                Function(f As System.Windows.Forms.Form, texto As String)
+                    If TypeOf f Is Caja.frmDevolucionTPV Then
+                        Try
+                            Pantallas.Control(Of System.Windows.Forms.Control)(f, "TxtTicket").Text = "TK019-1"
+                            Invocar(f, "CargarDevolucion")
+                            CallByName(Pantallas.Control(Of System.Windows.Forms.Control)(f, "ChkDevolCompleta"), "Checked", CallType.Let, True)
+                            Pantallas.Control(Of System.Windows.Forms.Control)(f, "TxtObservaciones").Text = "Devuelve el ticket entero"
+                            completa = f.GetType().GetMethod("CheckDevolCompleta", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+                            contador = DirectCast(f, Caja.frmDevolucionTPV).SelDataTPV.IDContadorFacturaVentaTPV
+                        Catch ex As Exception
+                            fallo = If(ex.InnerException, ex).ToString()
+                        End Try
+                        Return System.Windows.Forms.DialogResult.Cancel
+                    End If
+                    Return System.Windows.Forms.DialogResult.OK
+                End Function)
+            Assert.IsNull(fallo)
+            Assert.AreEqual(1, textos.Count, String.Join(" | ", textos))
+            Assert.IsTrue(CBool(completa))
+            Assert.AreEqual("AB019", contador)
+        Finally
+            dc = cliente.SelOnPrimaryKey("TPV086CLI")
+            dc.Rows(0)("IDContadorAbono") = DBNull.Value
+            cliente.Update(dc)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' 086's cash management from the cash count by sales (TPVARQUEOV "Gestion Caja") on yesterday's
     ''' ticket TK019-3 (58,30 in cash, two lines): half of it reserved (29,15) takes the book's line of
     ''' 22, which is left as a gift not to be invoiced, and the ticket's cash payment is made again.
