@@ -185,6 +185,24 @@ Public Module General
         Next
     End Sub
 
+    ''' <summary>
+    ''' Disposes a shortcut label shown while Ctrl is held, together with the font made for it.
+    ''' </summary>
+    Sub QuitarEtiqueta(ByVal lbl As Control)
+        Dim fnt As Font = lbl.Font
+        lbl.Dispose()
+        fnt.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Disposes every child control of c, each with its font: the shortcut labels added on Ctrl.
+    ''' </summary>
+    Sub QuitarEtiquetas(ByVal c As Control)
+        For i As Integer = c.Controls.Count - 1 To 0 Step -1
+            QuitarEtiqueta(c.Controls(i))
+        Next
+    End Sub
+
 
 #End Region
 

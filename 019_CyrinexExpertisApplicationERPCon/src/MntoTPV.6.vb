@@ -464,6 +464,19 @@ Partial Public Class MntoTPV
         End SyncLock
     End Sub
 
+    ''' <summary>
+    ''' The text still to print: the rest left by the previous page, or on the first page the
+    ''' whole ticket file.
+    ''' </summary>
+    Private Function TextoPorImprimir(ByVal archivoTiket As String) As String
+        If Not textoPendienteImpresion Is Nothing Then Return textoPendienteImpresion
+        ' Reads with the system ANSI code page.
+        Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
+        Dim facturatxt As String = objReader.ReadToEnd()
+        objReader.Close()
+        Return facturatxt
+    End Function
+
     Protected Overridable Sub PrintPageTicket(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         'Comenzamos en la posicion 0
 
@@ -481,15 +494,7 @@ Partial Public Class MntoTPV
 
         ' A fixed-width font keeps the column layout of the text ticket aligned.
         Dim fuente As Font = New Font("Courier New", 8)
-        Dim facturatxt As String
-        If textoPendienteImpresion Is Nothing Then
-            ' Reads with the system ANSI code page.
-            Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
-            facturatxt = objReader.ReadToEnd()
-            objReader.Close()
-        Else
-            facturatxt = textoPendienteImpresion
-        End If
+        Dim facturatxt As String = TextoPorImprimir(archivoTiket)
 
         ' cantidadEnPagina receives how many characters of the text fit inside the margin bounds.
         e.Graphics.MeasureString(facturatxt, fuente, e.MarginBounds.Size, StringFormat.GenericTypographic, cantidadEnPagina, cantidadEnLinea)
@@ -569,14 +574,7 @@ Partial Public Class MntoTPV
         End If
 
         Dim fuente As Font = New Font("Courier New", 8)
-        Dim facturatxt As String
-        If textoPendienteImpresion Is Nothing Then
-            Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
-            facturatxt = objReader.ReadToEnd()
-            objReader.Close()
-        Else
-            facturatxt = textoPendienteImpresion
-        End If
+        Dim facturatxt As String = TextoPorImprimir(archivoTiket)
 
         e.Graphics.MeasureString(facturatxt, fuente, e.MarginBounds.Size, StringFormat.GenericTypographic, cantidadEnPagina, cantidadEnLinea)
 
@@ -654,14 +652,7 @@ Partial Public Class MntoTPV
         End If
 
         Dim fuente As Font = New Font("Courier New", 8)
-        Dim facturatxt As String
-        If textoPendienteImpresion Is Nothing Then
-            Dim objReader As New StreamReader(archivoTiket & ".txt", Encoding.Default)
-            facturatxt = objReader.ReadToEnd()
-            objReader.Close()
-        Else
-            facturatxt = textoPendienteImpresion
-        End If
+        Dim facturatxt As String = TextoPorImprimir(archivoTiket)
 
         e.Graphics.MeasureString(facturatxt, fuente, e.MarginBounds.Size, StringFormat.GenericTypographic, cantidadEnPagina, cantidadEnLinea)
 

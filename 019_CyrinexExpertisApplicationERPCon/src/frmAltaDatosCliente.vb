@@ -234,14 +234,6 @@ Public Class frmAltaDatosCliente
         End If
     End Sub
 
-    Private Sub QuitarEtiquetas(ByVal c As Control)
-        For i As Integer = c.Controls.Count - 1 To 0 Step -1
-            Dim fnt As Font = c.Controls(i).Font
-            c.Controls(i).Dispose()
-            fnt.Dispose()
-        Next
-    End Sub
-
     Protected Overridable Sub frmAltaDatosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Data loading is skipped in the designer. It runs before ResizeControls, so resizing sees

@@ -1100,14 +1100,6 @@ Public Class frmCobrar
         End If
     End Sub
 
-    Private Sub QuitarEtiquetas(ByVal c As Control)
-        For i As Integer = c.Controls.Count - 1 To 0 Step -1
-            Dim fnt As Font = c.Controls(i).Font
-            c.Controls(i).Dispose()
-            fnt.Dispose()
-        Next
-    End Sub
-
     ''' <summary>
     ''' Payment buttons carry a Keys value in Tag, and a matching key clicks the button.
     ''' MyBase.ProcessDialogKey is never called, so the base Form's own dialog-key processing does

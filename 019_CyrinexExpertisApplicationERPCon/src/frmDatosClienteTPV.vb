@@ -597,23 +597,13 @@ Public Class frmDatosClienteTPV
         If e.KeyCode = Keys.ControlKey Then
             For Each Btn As Button In FlowOpcionesCliente.Controls
                 If Btn.Controls.Count > 0 Then
-                    For i As Integer = Btn.Controls.Count - 1 To 0 Step -1
-                        Dim lbl As Control = Btn.Controls(i)
-                        Dim fnt As Font = lbl.Font
-                        lbl.Dispose()
-                        fnt.Dispose()
-                    Next
+                    QuitarEtiquetas(Btn)
                     Btn.Controls.Clear()
                 End If
             Next
             For Each Btn As Button In PnlButtons.Controls
                 If Btn.Controls.Count > 0 Then
-                    For i As Integer = Btn.Controls.Count - 1 To 0 Step -1
-                        Dim lbl As Control = Btn.Controls(i)
-                        Dim fnt As Font = lbl.Font
-                        lbl.Dispose()
-                        fnt.Dispose()
-                    Next
+                    QuitarEtiquetas(Btn)
                     Btn.Controls.Clear()
                 End If
             Next

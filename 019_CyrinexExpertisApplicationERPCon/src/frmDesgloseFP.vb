@@ -96,17 +96,6 @@ Public Class frmDesgloseFP
             End If
         End If
     End Sub
-
-    Private Sub QuitarEtiquetas(ByVal c As Control)
-        Dim etiquetas(c.Controls.Count - 1) As Control
-        c.Controls.CopyTo(etiquetas, 0)
-        c.Controls.Clear()
-        For Each ctl As Control In etiquetas
-            Dim f As System.Drawing.Font = ctl.Font
-            ctl.Dispose()
-            f.Dispose()
-        Next
-    End Sub
 #End Region
 
     Private Sub frmDesgloseFP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -52,11 +52,7 @@ Public Class frmDevolucion
             Dim dt As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("vFrmMntoTPVAlbaranVentalinea", oFilter)
             If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                 If Me.FrmArticulos.Controls.ContainsKey("Error") Then
-                    Dim ctlError As Control = Me.FrmArticulos.Controls("Error")
-                    Me.FrmArticulos.Controls.Remove(ctlError)
-                    Dim fontError As Font = ctlError.Font
-                    ctlError.Dispose()
-                    fontError.Dispose()
+                    QuitarEtiqueta(Me.FrmArticulos.Controls("Error"))
                 End If
                 Me.GrdArticulos.DataSource = dt
             Else
@@ -99,11 +95,7 @@ Public Class frmDevolucion
             Dim dt As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("vFrmMntoTPVAlbaranVentalinea", oFilter)
             If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                 If Me.FrmArticulos.Controls.ContainsKey("Error") Then
-                    Dim ctlError As Control = Me.FrmArticulos.Controls("Error")
-                    Me.FrmArticulos.Controls.Remove(ctlError)
-                    Dim fontError As Font = ctlError.Font
-                    ctlError.Dispose()
-                    fontError.Dispose()
+                    QuitarEtiqueta(Me.FrmArticulos.Controls("Error"))
                 End If
                 Me.GrdArticulos.DataSource = dt
             Else

@@ -83,9 +83,7 @@ Public Class frmDevolucionTPV
             ' The label is found by its name "Error", so only one is ever added, and it is
             ' removed once lines load.
             If Me.FrmArticulos.Controls.ContainsKey("Error") Then
-                Dim fnt As Font = Me.FrmArticulos.Controls("Error").Font
-                Me.FrmArticulos.Controls("Error").Dispose()
-                fnt.Dispose()
+                QuitarEtiqueta(Me.FrmArticulos.Controls("Error"))
             End If
             ' Each line starts unchecked at its full served quantity; AcceptChanges makes
             ' these values the unchanged baseline.
@@ -357,25 +355,13 @@ Public Class frmDevolucionTPV
                     If TypeOf ct Is Label Then
                         ' Only the first Label in the grid is removed; Exit For also stops the
                         ' loop right after the collection changes.
-                        Dim fnt As Font = ct.Font
                         GrdArticulos.Controls.Remove(ct)
-                        ct.Dispose()
-                        fnt.Dispose()
+                        QuitarEtiqueta(ct)
                         Exit For
                     End If
                 Next
             End If
         End If
-    End Sub
-
-    Private Sub QuitarEtiquetas(ByVal padre As Windows.Forms.Control)
-        For i As Integer = padre.Controls.Count - 1 To 0 Step -1
-            Dim c As Windows.Forms.Control = padre.Controls(i)
-            Dim fnt As Font = c.Font
-            padre.Controls.RemoveAt(i)
-            c.Dispose()
-            fnt.Dispose()
-        Next
     End Sub
 
     Private Sub TxtTicket_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTicket.GotFocus

@@ -338,9 +338,7 @@ Public Class frmGestionAlmacenTPV
 
     Private Sub LiberarEtiquetasAtajo()
         For Each lbl As Label In mEtiquetasAtajo
-            Dim fnt As Drawing.Font = lbl.Font
-            lbl.Dispose()
-            fnt.Dispose()
+            QuitarEtiqueta(lbl)
         Next
         mEtiquetasAtajo.Clear()
     End Sub

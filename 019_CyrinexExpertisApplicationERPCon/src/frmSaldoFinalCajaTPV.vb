@@ -537,12 +537,6 @@ Public Class frmSaldoFinalCajaTPV
         End If
     End Sub
 
-    Private Sub QuitarEtiqueta(ByVal lbl As Control)
-        Dim fnt As Font = lbl.Font
-        lbl.Dispose()
-        fnt.Dispose()
-    End Sub
-
     Private Sub frmSaldoFinalCajaTPV_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Keeps the data access out of the designer.
         If Not Me.DesignMode Then

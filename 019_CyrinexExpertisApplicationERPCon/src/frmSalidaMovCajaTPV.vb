@@ -291,21 +291,17 @@ Public Class frmSalidaMovCajaTPV
                 If TypeOf objCtrl Is Cyrinex.Expertis.Engine.UI.Button Then
                     ' Every child control is disposed, so these buttons must not hold children
                     ' of their own.
-                    Do While objCtrl.Controls.Count > 0
-                        Me.DisposeLabel(objCtrl.Controls(0))
-                    Loop
+                    QuitarEtiquetas(objCtrl)
                 End If
             Next
-            Do While Me.btnOK.Controls.Count > 0
-                Me.DisposeLabel(Me.btnOK.Controls(0))
-            Loop
+            QuitarEtiquetas(Me.btnOK)
 
             ' Quitamos la etiqueta de la rejilla
             If Me.GrdMovCaja.Controls.Count > 0 Then
                 For Each objCtrl As System.Windows.Forms.Control In Me.GrdMovCaja.Controls
                     If TypeOf objCtrl Is Cyrinex.Expertis.Engine.UI.Label Then
                         Me.GrdMovCaja.Controls.Remove(objCtrl)
-                        Me.DisposeLabel(objCtrl)
+                        QuitarEtiqueta(objCtrl)
                         ' Exit For is required, because removing from the collection while
                         ' enumerating it would throw.
                         Exit For
@@ -450,11 +446,6 @@ Public Class frmSalidaMovCajaTPV
     End Sub
     Private Sub BtnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancelar.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-    End Sub
-    Private Sub DisposeLabel(ByVal lbl As System.Windows.Forms.Control)
-        Dim fnt As Font = lbl.Font
-        lbl.Dispose()
-        If Not fnt Is Nothing Then fnt.Dispose()
     End Sub
 
 #End Region
