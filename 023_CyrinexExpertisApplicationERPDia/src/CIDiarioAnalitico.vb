@@ -82,11 +82,6 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             e.Cancel = Not ValidarCentrosG(fwiCentroGDesde.Text, fwiCentroGHasta.Text)
         End Sub
 
-        Private Sub fwiCentroGDesde_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCentroGDesde.Validating
-            ' Validated copies Desde into Hasta, so the range is checked against that value.
-            e.Cancel = Not ValidarCentrosG(fwiCentroGDesde.Text, fwiCentroGDesde.Text)
-        End Sub
-
         Private Function ValidarCentrosG(ByVal strCentroGDesde As String, ByVal strCentroGHasta As String) As Boolean
             Dim blnRet As Boolean = True
 
@@ -116,11 +111,6 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
         Private Sub fwiCentroHasta_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCentroHasta.Validating
             e.Cancel = Not ValidarCentros(fwiCentroDesde.Text, fwiCentroHasta.Text)
-        End Sub
-
-        Private Sub fwiCentroDesde_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCentroDesde.Validating
-            ' Validated copies Desde into Hasta, so the range is checked against that value.
-            e.Cancel = Not ValidarCentros(fwiCentroDesde.Text, fwiCentroDesde.Text)
         End Sub
 
         Private Function ValidarCentros(ByVal strCentroDesde As String, ByVal strCentroHasta As String) As Boolean

@@ -98,15 +98,6 @@ Public Class frmBalanceGeneral
         End If
     End Sub
 
-    ''' <summary>
-    ''' Validating runs before Validated, so the range is checked on the text as typed, before
-    ''' PuntoPorCero rewrites it.
-    ''' </summary>
-    Protected Overridable Sub fwiCuentaDesde_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaDesde.Validating
-        ' Validated copies Desde into Hasta, so the range is checked against that value.
-        e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaDesde.Text)
-    End Sub
-
     Protected Overridable Sub fwiCuentaHasta_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaHasta.Validating
         e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaHasta.Text)
     End Sub

@@ -136,11 +136,6 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             End If
         End Sub
 
-        Protected Overridable Sub fwiCuentaDesde_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles fwiCuentaDesde.Validating
-            ' Validated copies Desde into Hasta, so the range is checked against that value.
-            e.Cancel = Not Me.ValidarCuentas(Me.fwiCuentaDesde.Text, Me.fwiCuentaDesde.Text)
-        End Sub
-
         Protected Overridable Sub fwiCuentaHasta_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles fwiCuentaHasta.Validating
             e.Cancel = Not Me.ValidarCuentas(Me.fwiCuentaDesde.Text, Me.fwiCuentaHasta.Text)
         End Sub

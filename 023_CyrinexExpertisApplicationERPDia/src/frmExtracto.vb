@@ -150,11 +150,6 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
             End If
         End Sub
 
-        Protected Overridable Sub fwiCuentaDesde_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaDesde.Validating
-            ' Validated copies Desde into Hasta, so the range is checked against that value.
-            e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaDesde.Text)
-        End Sub
-
         Protected Overridable Sub fwiCuentaHasta_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles fwiCuentaHasta.Validating
             e.Cancel = Not ValidarCuentas(fwiCuentaDesde.Text, fwiCuentaHasta.Text)
         End Sub
