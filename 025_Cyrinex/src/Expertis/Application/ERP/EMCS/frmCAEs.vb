@@ -12,10 +12,10 @@ Public Class frmCAEs
         Try
             Dim oCodigos As New Business.EMCS.EMCSCodigos
             oCodigos.Update(dtVista)
-        Catch
-        Finally
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
+        Catch ex As Exception
+            Windows.Forms.MessageBox.Show(ex.Message, Me.Text, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
 
