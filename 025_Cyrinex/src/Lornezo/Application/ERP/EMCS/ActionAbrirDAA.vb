@@ -10,7 +10,7 @@ Namespace Lornezo.Application.ERP.EMCS
             If record.Rows.Count > 0 Then
                 ' A note with no linked document shows a message instead of opening an empty form.
                 If IsDBNull(record.Rows(0)("NDAA")) Then
-                    LornezoApp.GenerateMessage("Este Albarán no tiene asociado ningún DAA", Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Information)
+                    LornezoApp.GenerateMessage("Este Albarán no tiene asociado ningún DAA", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                 Else
                     LornezoApp.OpenForm("BDGDAARC", New StringFilterItem("NDAA", FilterOperator.Equal, record.Rows(0)("NDAA")), Nothing, Nothing)
                 End If
