@@ -85,6 +85,8 @@ Public Class CIEmpresaPrevisiones
 
     Private Sub ADDGridColumns()
         Grid1.DataSource = Nothing
+        Grid1.RootTable.Groups.Clear()
+        Grid1.RootTable.SortKeys.Clear()
 
         ' With Option Compare Text, the tab key is compared case-insensitively.
         Select Case TabConsulta.SelectedTab.Key
