@@ -210,7 +210,7 @@ Partial Public Class CIEmpresasAvanzadas
                 SuperBusquedaInfo(UBound(SuperBusquedaInfo)) = VarAdvInfo
             End If
 
-            If Length(txtInNotInCategoria.Text) > 0 Then
+            If Length(txtCriterioCategoria.Text) > 0 Then
                 Dim VarAdvInfo As New FiltrosCIEmpresaAvanzada.SuperAdvInfo()
                 VarAdvInfo.strCriterio = Me.txtCriterioCategoria.Text
                 VarAdvInfo.strEntidad = "tbEmpresaCategoria"
@@ -222,7 +222,7 @@ Partial Public Class CIEmpresasAvanzadas
                 SuperBusquedaInfo(UBound(SuperBusquedaInfo)) = VarAdvInfo
             End If
 
-            If Length(txtInNotInPersona.Text) > 0 Then
+            If Length(txtCriterioPersona.Text) > 0 Then
                 Dim VarAdvInfo As New FiltrosCIEmpresaAvanzada.SuperAdvInfo()
                 VarAdvInfo.strCriterio = Me.txtCriterioPersona.Text
                 VarAdvInfo.strEntidad = "tbEmpresaPersona"
