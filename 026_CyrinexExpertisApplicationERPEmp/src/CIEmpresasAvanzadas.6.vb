@@ -215,16 +215,17 @@ Partial Public Class CIEmpresasAvanzadas
     ''' closed.
     ''' </summary>
     Private Function VerSQL(ByVal strTexto As String) As String
-        Dim frmItt As New FormularioTexto
+        Using frmItt As New FormularioTexto
 
-        frmItt.Text = "Editor de texto"
-        frmItt.Texto = strTexto
-        frmItt.btnCrearObservacion.Visible = False
-        frmItt.TextBox.ScrollBars = ScrollBars.Vertical
-        frmItt.pnlEntidad.Visible = False
-        frmItt.ShowDialog()
+            frmItt.Text = "Editor de texto"
+            frmItt.Texto = strTexto
+            frmItt.btnCrearObservacion.Visible = False
+            frmItt.TextBox.ScrollBars = ScrollBars.Vertical
+            frmItt.pnlEntidad.Visible = False
+            frmItt.ShowDialog()
 
-        Return frmItt.Texto
+            Return frmItt.Texto
+        End Using
     End Function
 
     Private Sub GridActividades_Click(ByVal sender As Object, _
@@ -246,10 +247,11 @@ Partial Public Class CIEmpresasAvanzadas
                             ' The activity card opens only for a row that holds an
                             ' IDActividad.
                             If Length(.GetValue("IDActividad")) > 0 Then
-                                Dim frmFicha As New FrmFichaEmpresa
-                                frmFicha.IDActividad = .GetValue("IDActividad")
-                                frmFicha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Actividad
-                                frmFicha.ShowDialog()
+                                Using frmFicha As New FrmFichaEmpresa
+                                    frmFicha.IDActividad = .GetValue("IDActividad")
+                                    frmFicha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Actividad
+                                    frmFicha.ShowDialog()
+                                End Using
                             End If
 
                         Case "IconoTexto"
@@ -273,13 +275,14 @@ Partial Public Class CIEmpresasAvanzadas
     ''' Opens the note editable and returns its text after the dialog closes.
     ''' </summary>
     Public Function AbrirFormObservaciones(ByVal strTexto As String) As String
-        Dim frmItt As New CommonClasses.FormularioTexto()
+        Using frmItt As New CommonClasses.FormularioTexto()
 
-        frmItt.Texto = strTexto
-        frmItt.SoloLectura = False
-        frmItt.ShowDialog()
+            frmItt.Texto = strTexto
+            frmItt.SoloLectura = False
+            frmItt.ShowDialog()
 
-        Return frmItt.Texto
+            Return frmItt.Texto
+        End Using
     End Function
 
     Private Delegate Function EnviarMailsActividades(ByVal Data As MailOptionsInfo, _
