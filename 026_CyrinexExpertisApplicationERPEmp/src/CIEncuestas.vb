@@ -250,12 +250,13 @@ Public Class CIEncuestas
                 ' A row with no Operador is compared with Igual. Valor is converted by type in
                 ' ADDNewFilter, so text that CBool or CDate cannot read raises an exception here.
                 filtroCuestion.Add(ADDNewFilter(CType(Row("TipoCuestion"), enumprtTipoParametro), CType(Nz(Row("Operador"), enumOperadores.Igual), enumOperadores), CType(Row("Valor"), String)))
+                If Length(Me.cbxFechaEncuesta.Value) > 0 Then filtroCuestion.Add(New DateFilterItem("FechaEncuesta", Me.cbxFechaEncuesta.Value))
                 filtroCuestiones.Add(filtroCuestion)
             Next
 
-            ' The date goes into the same union as the questions. With optOR checked it is one
-            ' more alternative, not a restriction on the others.
-            If Length(Me.cbxFechaEncuesta.Value) > 0 Then
+            ' The date goes into each question's condition, so it restricts the result whichever
+            ' option is checked; with no question values it is the only condition.
+            If Length(Me.cbxFechaEncuesta.Value) > 0 AndAlso rowCuestiones.Length = 0 Then
                 filtroCuestiones.Add(New DateFilterItem("FechaEncuesta", Me.cbxFechaEncuesta.Value))
             End If
 
