@@ -122,11 +122,11 @@ Public Class CIVisitasEmpresa
                             End If
                         Case "Texto"
                             Dim str As String = AbrirFormObservaciones(.Value("Texto") & String.Empty, True, Nothing)
-                            ' Option Compare Text makes this comparison case-insensitive, so an
-                            ' edit that only changes letter case counts as no change and is not
+                            ' This comparison is ordinal despite Option Compare Text, so an
+                            ' edit that only changes letter case counts as a change and is
                             ' written back. Appending String.Empty turns a null note into an empty
                             ' string before comparing.
-                            If (.Value("Texto") & String.Empty) <> String.Concat(str, String.Empty) Then
+                            If Not String.Equals(.Value("Texto") & String.Empty, String.Concat(str, String.Empty), StringComparison.Ordinal) Then
                                 .SetValue("Texto", str)
                             End If
                         Case "IconoEmpresa"
