@@ -286,6 +286,9 @@ Partial Public Class DgrmRecursos
                     End If
                 End If
             Next
+        Else
+            grf = Nothing
+            PaintPanel.Invalidate()
         End If
         ' Drops shape references and the paint state that point into the previous graph.
         LimpiarVariablesRecursos()
@@ -323,7 +326,7 @@ Partial Public Class DgrmRecursos
 
     Private Sub DgrmRecursos_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim DgrmRecursos As New GeneralDgrmRecursos
-        DgrmRecursos.SaveSizePanel(350, "DgrmRecursos")
+        DgrmRecursos.SaveSizePanel(PnlInfoRecurso.Width, "DgrmRecursos")
     End Sub
 
     Private Sub PaintPanel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PaintPanel.Paint
@@ -437,7 +440,10 @@ Partial Public Class DgrmRecursos
                 PaintGp.AddLine(PaintInitPoint, PtObj)
             End If
             PaintInitPoint = PtObj
-            gr.DrawPath(New System.Drawing.Pen(System.Drawing.Color.Lime), PaintGp)
+            Using pn As New System.Drawing.Pen(System.Drawing.Color.Lime)
+                gr.DrawPath(pn, PaintGp)
+            End Using
+            gr.Dispose()
         End If
     End Sub
 
