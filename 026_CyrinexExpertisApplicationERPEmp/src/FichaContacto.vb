@@ -41,6 +41,7 @@ Partial Public Class FichaContacto
             f.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Contacto
             ' ShowDialog is modal, so this handler waits until the card is closed.
             f.ShowDialog()
+            f.Dispose()
 
         End If
 
