@@ -61,10 +61,9 @@ Public Class Grafo
             ' through this property is not returned; with no file name the result is Nothing.
             If Len(mImageFile) Then
                 Dim ms As MemoryStream = New MemoryStream()
-                Dim image As Bitmap
-                image = New Bitmap(mImageFile)
-                image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
-                image.Dispose()
+                Using image As Bitmap = New Bitmap(mImageFile)
+                    image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
                 photo = ms.ToArray
             Else
 
