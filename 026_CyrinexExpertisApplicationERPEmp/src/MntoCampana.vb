@@ -50,8 +50,11 @@ Public Class MntoCampana
         Data.MaxHeight = 95
         Me.Data.OriginalWidth = Me.CtrlImage1.Width
         Data.MaxWidth = 95
-        If Not ExpertisApp.GetIcon(Me.ProgramInfo.Icon, Nothing).ToBitmap Is Nothing Then Me.Data.ErrorImage = ExpertisApp.GetIcon(Me.ProgramInfo.Icon, Nothing).ToBitmap
-        If Not ExpertisApp.GetIcon(Me.ProgramInfo.Icon, Nothing).ToBitmap Is Nothing Then Me.Data.InitialImage = ExpertisApp.GetIcon(Me.ProgramInfo.Icon, Nothing).ToBitmap
+        Dim ico As System.Drawing.Icon = ExpertisApp.GetIcon(Me.ProgramInfo.Icon, Nothing)
+        If Not Me.Data.ErrorImage Is Nothing Then Me.Data.ErrorImage.Dispose()
+        If Not Me.Data.InitialImage Is Nothing Then Me.Data.InitialImage.Dispose()
+        Me.Data.ErrorImage = ico.ToBitmap
+        Me.Data.InitialImage = ico.ToBitmap
         Me.Data.Reposicionamiento = True
         Me.CtrlImage1.DatosFotoInfo = Data
         Me.Data.DatosEntidad = New Cyrinex.Expertis.Business.General.EntidadFotoInfo
