@@ -116,9 +116,9 @@ Public Class MntoCuestion
         Me.Grid.Columns("NombEnumerado").EditType = Janus.Windows.GridEX.EditType.NoEdit
 
         If TipoCuestion >= 0 Then
-            ' The parameter only decides whether any column is unlocked. The column to unlock
-            ' is chosen from the row's current TipoCuestion value.
-            Select Case CType(Me.Grid.GetValue("TipoCuestion"), Cyrinex.Expertis.Business.BusinessEnum.enumprtTipoParametro)
+            ' The parameter decides whether any column is unlocked, and which column is
+            ' unlocked.
+            Select Case CType(TipoCuestion, Cyrinex.Expertis.Business.BusinessEnum.enumprtTipoParametro)
                 Case Cyrinex.Expertis.Business.BusinessEnum.enumprtTipoParametro.Enumerados
                     Me.Grid.Columns("NombEnumerado").EditType = CType(6, Janus.Windows.GridEX.EditType)
                 Case Cyrinex.Expertis.Business.BusinessEnum.enumprtTipoParametro.Entidad
@@ -254,6 +254,7 @@ Public Class MntoCuestion
                         frmTexto.Texto = Me.Grid.GetValue(c.Key) & String.Empty
                         ' The cell is written back only when the text window closes with OK.
                         If frmTexto.ShowDialog() = System.Windows.Forms.DialogResult.OK Then Me.Grid.SetValue(c.Key, frmTexto.Texto)
+                        frmTexto.Dispose()
 
                 End Select
             End If
