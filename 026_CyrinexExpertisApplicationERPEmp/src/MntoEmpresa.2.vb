@@ -202,11 +202,11 @@ Partial Public Class MntoEmpresa
                             End If
                         Case "Texto"
                             Dim sResul As String = AbrirFormObservaciones(.Value("Texto") & String.Empty, False)
-                            ' Option Compare Text makes this comparison ignore case, so an
-                            ' edit that only changes letter case is not written back.
+                            ' String.Equals compares ordinally despite Option Compare Text,
+                            ' so an edit that only changes letter case is also written back.
                             ' Appending String.Empty turns a null cell into "" so the
                             ' comparison never meets Nothing.
-                            If .Value("Texto") & String.Empty <> sResul & String.Empty Then
+                            If Not String.Equals(.Value("Texto") & String.Empty, sResul & String.Empty) Then
                                 .SetValue("Texto", sResul)
                             End If
                     End Select
@@ -249,7 +249,7 @@ Partial Public Class MntoEmpresa
                             End If
                         Case "Texto"
                             Dim sResul As String = AbrirFormObservaciones(.Value("Texto") & String.Empty, False)
-                            If .Value("Texto") & String.Empty <> sResul Then
+                            If Not String.Equals(.Value("Texto") & String.Empty, sResul & String.Empty) Then
                                 .SetValue("Texto", sResul)
                             End If
                         Case "IconoRecursos"
@@ -370,7 +370,7 @@ Partial Public Class MntoEmpresa
                     Select Case col.Key
                         Case "Texto", "DescMotivo"
                             Dim sResul As String = AbrirFormObservaciones(.Value(col.Key) & String.Empty, False, col.Caption)
-                            If .Value(col.Key) & String.Empty <> sResul Then
+                            If Not String.Equals(.Value(col.Key) & String.Empty, sResul & String.Empty) Then
                                 .SetValue(col.Key, sResul)
                             End If
                         Case "IDOfertaComercial"
