@@ -149,6 +149,8 @@ Partial Public Class MntoEmpresa
                                 .Columns("Valor").ButtonStyle = ButtonStyle.EllipsisButton
                                 .Columns("Valor").EditType = EditType.TextBox
                                 oSearchValor = New AdvancedSearch()
+                                AddHandler oSearchValor.SelectionChanged, AddressOf oSearchValor_SelectionChanged
+                                AddHandler oSearchValor.SetPredefinedFilter, AddressOf oSearchValor_SetPredefinedFilter
                                 oSearchValor.EntityName = Enti
                             End If
                         End If
