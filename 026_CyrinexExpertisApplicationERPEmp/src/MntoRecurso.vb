@@ -68,6 +68,7 @@ Public Class MntoRecurso
                         fGSelImgRecurso.Text = "Seleccione imagen para el recurso: " & Me.Grid.GetValue("DescRecurso")
                         fGSelImgRecurso.IDRecurso = CType(Me.Grid.GetValue("IDRecurso"), String)
                         fGSelImgRecurso.ShowDialog()
+                        fGSelImgRecurso.Dispose()
                 End Select
             End If
         End If
