@@ -138,6 +138,7 @@ Public Class RecursoGraf
             mXLabelTotalLength = 0
             ReDim mXScalePoints1(-1)
             ReDim mXScalePoints2(-1)
+            ReDim mMarks(-1)
             If Not (mPoints Is Nothing OrElse mPoints.Length <= 0) Then
                 ' Used only to measure label text.
                 Dim g As Graphics = Me.CreateGraphics
@@ -201,8 +202,13 @@ Public Class RecursoGraf
                     mYScalePoints(2) = mMin + 2 * mDelta
                     mYScalePoints(3) = mMin + 3 * mDelta
                     mYScalePoints(4) = mMax
+                    For i = 0 To mYScalePoints.Length - 1
+                        Dim tickSize As SizeF = g.MeasureString(Format(mYScalePoints(i), mYLabelFormatString), mLabelFont)
+                        If mxLeftMargin < tickSize.Width + 10 Then mxLeftMargin = tickSize.Width + 10
+                    Next
                 End If
 
+                g.Dispose()
             End If
 
             Me.Invalidate()
@@ -212,8 +218,10 @@ Public Class RecursoGraf
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
 
         ' Only the clip area is cleared.
-        e.Graphics.FillRectangle(New SolidBrush(Color.White), e.ClipRectangle)
-        e.Graphics.DrawRectangle(New Pen(Settings.FlatBorderColor), 0, 0, Width - 1, Height - 1)
+        e.Graphics.FillRectangle(Brushes.White, e.ClipRectangle)
+        Using borderPen As New Pen(Settings.FlatBorderColor)
+            e.Graphics.DrawRectangle(borderPen, 0, 0, Width - 1, Height - 1)
+        End Using
 
         ' Needs at least one finite value, not just a non-empty array.
         If Not (mPoints Is Nothing OrElse mPoints.Length <= 0) And mPointsCount > 0 Then ' Si hay puntos
@@ -225,16 +233,18 @@ Public Class RecursoGraf
 
                 Dim xLeft As Single = mxLeftMargin
                 Dim bottom As Single = cyBottomMargin
-                Dim clipHeight As Single = e.ClipRectangle.Height
+                Dim clipHeight As Single = Me.Height
 
-                e.Graphics.DrawRectangle(New Pen(Settings.FlatBorderColor), mxLeftMargin, 20, Width - (mxLeftMargin + cxRightMargin), Height - 55)
+                Using framePen As New Pen(Settings.FlatBorderColor)
+                    e.Graphics.DrawRectangle(framePen, mxLeftMargin, 20, Width - (mxLeftMargin + cxRightMargin), Height - 55)
+                End Using
 
                 ' Pixels per unit of value. Height 255 leaves a 200-pixel plot, and a range of
                 ' 0 to 100 gives 2 pixels per unit.
                 Dim factorY As Double = (Height - 55) / (mMax - mMin) 'Orden
 
                 ' Obtiene el factor de conversion del eje horizontal
-                Dim factorX As Double = (Width - (mxLeftMargin + cxRightMargin)) / (mPoints.Length - 1)
+                Dim factorX As Double = (Width - (mxLeftMargin + cxRightMargin)) / Math.Max(mPoints.Length - 1, 1)
 
                 Dim markPen As New Pen(Color.Coral)
 
@@ -264,13 +274,14 @@ Public Class RecursoGraf
                 If puntos.Length > 1 Then
                     e.Graphics.DrawLines(markPen, puntos)
                 End If
+                markPen.Dispose()
 
                 ' Imprime las marcas del eje horizontal
                 Dim scalePen As New Pen(Color.Black)
                 Dim brush As Brush = scalePen.Brush
                 ' Day labels are used when they all fit side by side. Otherwise month labels
                 ' are used.
-                If e.ClipRectangle.Width > mXLabelTotalLength Then
+                If Me.Width > mXLabelTotalLength Then
                     DrawXScale(e.Graphics, mXScalePoints2, scalePen)
                 Else
                     DrawXScale(e.Graphics, mXScalePoints1, scalePen)
@@ -295,6 +306,8 @@ Public Class RecursoGraf
                     Dim rect As New RectangleF(lp, textSize)
                     e.Graphics.DrawString(mText, mLabelFont, brush, rect)
                 End If
+                brush.Dispose()
+                scalePen.Dispose()
             End If
         End If
     End Sub
@@ -309,7 +322,7 @@ Public Class RecursoGraf
         Dim ctlHeight As Single = Me.Height
         Dim brush As Brush = scalePen.Brush
         Dim factorY As Double = (Height - 55) / (mMax - mMin)
-        Dim factorX As Double = (Width - (mxLeftMargin + cxRightMargin)) / (mPoints.Length - 1)
+        Dim factorX As Double = (Width - (mxLeftMargin + cxRightMargin)) / Math.Max(mPoints.Length - 1, 1)
 
         Dim i As Integer
         Dim previous As New RectangleF
@@ -327,6 +340,7 @@ Public Class RecursoGraf
             End If
 
         Next
+        brush.Dispose()
     End Sub
 
     ''' <summary>
