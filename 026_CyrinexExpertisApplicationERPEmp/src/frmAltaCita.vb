@@ -29,6 +29,7 @@ Public Class frmAltaCita
     End Property
 
     Private IDOperario As String
+    Private mIDEmpresa As String = String.Empty
     Private Sub LoadDatos()
         ' A Date that was never set equals Nothing, so when the caller gives no date, both date
         ' boxes default to today.
@@ -162,11 +163,15 @@ Public Class frmAltaCita
     End Sub
 
     Private Sub advIDEmpresa_SelectionChanged(ByVal sender As Object, ByVal e As AdvSearchSelectionChangedEventArgs) Handles advIDEmpresa.SelectionChanged
+        mIDEmpresa = Convert.ToString(advIDEmpresa.Value)
         LoadDataPersonas()
     End Sub
 
     Private Sub advIDEmpresa_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles advIDEmpresa.Validated
-        LoadDataPersonas()
+        If Convert.ToString(advIDEmpresa.Value) <> mIDEmpresa Then
+            mIDEmpresa = Convert.ToString(advIDEmpresa.Value)
+            LoadDataPersonas()
+        End If
     End Sub
 
 End Class
