@@ -51,13 +51,11 @@ Public Class frmSaveCriterios
                 ' Option Compare Text makes this match ignore case, so an existing name typed in
                 ' different case still counts as that filter.
                 If ComboBox.Text = FiltroSuperior.DescFiltro Then
-                    If Length(ComboBox.Value) > 0 Then
-                        intIDFiltro = CInt(ComboBox.Value)
-                    End If
+                    intIDFiltro = CInt(FiltroSuperior.IDFiltro)
                     Exit For
                 End If
                 ' Reached only on a non-match, so after the loop intIDFiltro is -1 unless a name
-                ' matched and the combo had a value.
+                ' matched.
                 intIDFiltro = -1
             Next
 
