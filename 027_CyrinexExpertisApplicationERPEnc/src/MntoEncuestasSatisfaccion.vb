@@ -148,6 +148,7 @@ Public Class MntoEncuestasSatisfaccion
         Else
             ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        fNewEncuesta.Dispose()
 
     End Sub
 
@@ -155,7 +156,7 @@ Public Class MntoEncuestasSatisfaccion
         If Not Me.DesignMode Then
             ' With no survey row or no IDEncuesta, both child grids are cleared so no dimensions
             ' or answers of an earlier survey stay on screen.
-            If Not GridEncuesta Is Nothing AndAlso GridEncuesta.RowCount > 0 AndAlso Not GridEncuesta.GetValue("IDEncuesta") Is Nothing Then
+            If Not GridEncuesta Is Nothing AndAlso GridEncuesta.RowCount > 0 AndAlso Not GridEncuesta.GetValue("IDEncuesta") Is Nothing AndAlso Not IsDBNull(GridEncuesta.GetValue("IDEncuesta")) Then
                 Dim fFilter As New Engine.Filter
                 fFilter.Add(New Engine.NumberFilterItem("IDEncuesta", GridEncuesta.GetValue("IDEncuesta")))
                 fFilter.Add(New Engine.StringFilterItem("IDTipoEncuesta", GridEncuesta.GetValue("IDTipoEncuesta")))
@@ -261,10 +262,10 @@ Public Class MntoEncuestasSatisfaccion
         frmEditorObservaciones.ShowDialog()
         If frmEditorObservaciones.DialogResult = DialogResult.OK Then
             'guardamos el texto
-            Return frmEditorObservaciones.Texto
-        Else
-            Return Texto
+            Texto = frmEditorObservaciones.Texto
         End If
+        frmEditorObservaciones.Dispose()
+        Return Texto
     End Function
 
 End Class
