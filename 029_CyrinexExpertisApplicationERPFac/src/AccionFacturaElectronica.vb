@@ -33,7 +33,7 @@ Partial Public Class AccionFacturaElectronica
     ''' </summary>
     Private Function GenerarFacturasElectronicas(ByVal facturas As DataTable) As Integer?
         Dim continuar As Boolean
-        Dim frm As New FrmSelFactElec
+        Using frm As New FrmSelFactElec
         'Si se seleccina una sola factura
         If facturas.Rows.Count = 1 Then
             ' With one invoice, the dialog starts from that customer's permission. With
@@ -61,6 +61,7 @@ Partial Public Class AccionFacturaElectronica
         Else
             Return Nothing
         End If
+        End Using
     End Function
 
 #Region "Validacion de las facturas para facturas electronicas"
