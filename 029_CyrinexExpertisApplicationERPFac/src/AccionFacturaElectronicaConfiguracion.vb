@@ -11,10 +11,11 @@ Public Class AccionFacturaElectronicaConfiguracion
     ''' not used.
     ''' </summary>
     Public Sub Execute(ByVal entityName As String, ByVal programID As System.Guid, ByVal record As System.Data.DataTable) Implements IAction.Execute
-        Dim frmParamGF As New FrmParamFactElec
+        Using frmParamGF As New FrmParamFactElec
 
-        frmParamGF.ShowDialog()
+            frmParamGF.ShowDialog()
 
+        End Using
     End Sub
 #End Region
 
