@@ -281,7 +281,7 @@ Public Class CIControlGAIA
 
                 DtDirectories = New GAIADirectorios().Filter
                 ' A null or empty directory table leaves all three paths empty. A folder prompt
-                ' follows if any checked row is PDF_EMAIL, UBL20 or Q43.
+                ' follows if any downloadable row is PDF_EMAIL, UBL20 or Q43.
                 If Not (DtDirectories Is Nothing OrElse DtDirectories.Rows.Count <= 0) Then
                     For Each RowDirec As DataRow In DtDirectories.Select
                         ' EMAIL maps to the main path, AEAT430 to the attachments path and AEAT415
@@ -302,11 +302,11 @@ Public Class CIControlGAIA
                 End If
 
                 'Validamos si se han seleccionado tipos de ficheros que precisen carpeta especifica, por si hubiera que pedir alguna al usuario
-                Dim IntNumNoPdf As Integer = DtCheckRecord.Compute("COUNT(IDDocumento)", "DocFormat = 'PDF_EMAIL'")
-                Dim IntNumNoUBL20 As Integer = DtCheckRecord.Compute("COUNT(IDDocumento)", "DocFormat = 'UBL20'")
-                Dim IntNumNoQ43 As Integer = DtCheckRecord.Compute("COUNT(IDDocumento)", "DocFormat = 'Q43'")
+                Dim IntNumNoPdf As Integer = DtFilterRecord.Compute("COUNT(IDDocumento)", "DocFormat = 'PDF_EMAIL'")
+                Dim IntNumNoUBL20 As Integer = DtFilterRecord.Compute("COUNT(IDDocumento)", "DocFormat = 'UBL20'")
+                Dim IntNumNoQ43 As Integer = DtFilterRecord.Compute("COUNT(IDDocumento)", "DocFormat = 'Q43'")
 
-                ' The counts come from all checked rows, not only the downloadable ones.
+                ' The counts come only from the downloadable rows.
                 ' Cancelling the prompt abandons the whole download. Without a prompt,
                 ' StrPathFicheros stays empty, and any Case Else document receives an empty path.
                 If (IntNumNoPdf > 0 AndAlso RutaFicherosPrincipal.Length = 0) OrElse _
@@ -587,21 +587,20 @@ Public Class CIControlGAIA
         Dim FrmHistorial As frmHistoricoDocumentGAIA
         Dim GridTemp As Grid
 
-        ' The guard reads the documents grid even when another tab is active. History on the other
-        ' tabs therefore also needs a current row there.
-        If Length(GrdDatosGAIA.GetValue("IDDocumento")) > 0 Then
-            GridTemp = New Grid
-            Select Case TbcDatos.SelectedTab.Key
-                ' Like the keys in EjecutarConsulta, these match the tab keys only
-                ' case-insensitively. If the selected tab matches no key, GridTemp stays an
-                ' unbound new Grid.
-                Case "tbDatosGAIA"
-                    GridTemp = GrdDatosGAIA
-                Case "tbDatosParties"
-                    GridTemp = GrdDatosParties
-                Case "tbDatosPreferences"
-                    GridTemp = GrdDatosPreferences
-            End Select
+        ' The guard reads the grid of the selected tab.
+        GridTemp = New Grid
+        Select Case TbcDatos.SelectedTab.Key
+            ' Like the keys in EjecutarConsulta, these match the tab keys only
+            ' case-insensitively. If the selected tab matches no key, GridTemp stays an
+            ' unbound new Grid.
+            Case "tbDatosGAIA"
+                GridTemp = GrdDatosGAIA
+            Case "tbDatosParties"
+                GridTemp = GrdDatosParties
+            Case "tbDatosPreferences"
+                GridTemp = GrdDatosPreferences
+        End Select
+        If Length(GridTemp.GetValue("IDDocumento")) > 0 Then
             FrmHistorial = New frmHistoricoDocumentGAIA
             FrmHistorial.IDDocumento = GridTemp.GetValue("IDDocumento")
             FrmHistorial.Emisor = CType(GridTemp.GetValue("PartySender"), String)
