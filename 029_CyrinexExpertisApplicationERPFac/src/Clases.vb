@@ -231,7 +231,7 @@ End Class
 
 End Class
 
-Public Class ClassElementGAIA
+<Serializable()> Public Class ClassElementGAIA
     Public IDElement As String
     Public NElement As String
     Public DescElement As String
