@@ -191,15 +191,14 @@ Public Class FacturacionElectronicaGeneral
 
             If Length(lastCertID) > 0 Then
                 ' Find returns an empty collection, not Nothing, when the saved serial is not
-                ' installed, so the selection dialog below is skipped and the "no signature
-                ' selected" error is logged.
+                ' installed; the selection dialog below is then shown as when no serial is saved.
                 fromCollections = objStore.Certificates.Find(X509FindType.FindBySerialNumber, lastCertID, False)
             End If
         End If
 
-        ' si como resulatdo del proceso anterior se obtuvo una colección nula se 
+        ' si como resulatdo del proceso anterior se obtuvo una colección nula o vacía se 
         ' pregunta al cliente por el certificado que desea utilizar
-        If fromCollections Is Nothing Then
+        If fromCollections Is Nothing OrElse fromCollections.Count = 0 Then
             fromCollections = X509Certificate2UI.SelectFromCollection(objStore.Certificates, ExpertisApp.Traslate("Certificados Instalados"), ExpertisApp.Traslate("Seleccione un Certificado"), X509SelectionFlag.SingleSelection)
         End If
 
@@ -236,10 +235,10 @@ Public Class FacturacionElectronicaGeneral
         Dim objPdfSign As New PDFSign
         Dim estadoCertificado As DigitalCertificateStatus = objPdfSign.VerifyDigitalCertificate(Cert)
         Select Case estadoCertificado
-            Case DigitalCertificateStatus.NoProblem, DigitalCertificateStatus.CertificateAboutToBeExpired
-                Return ExpertisApp.Traslate("Validación de Certificado: |.|||", Cert.Issuer, Environment.NewLine, Environment.NewLine, estadoCertificado.ToString)
-            Case Else
+            Case DigitalCertificateStatus.Trusted, DigitalCertificateStatus.TimeStamped, DigitalCertificateStatus.NoProblem, DigitalCertificateStatus.CertificateAboutToBeExpired
                 Return String.Empty
+            Case Else
+                Return ExpertisApp.Traslate("Validación de Certificado: |.|||", Cert.Issuer, Environment.NewLine, Environment.NewLine, estadoCertificado.ToString)
         End Select
     End Function
 
@@ -460,7 +459,7 @@ Public Class FacturacionElectronicaGeneral
 
                 'Obtenemos el idContador (Serie) de la ruta del fichero serie.
                 Dim directorySerie As String = newElement.ExtraInfo.Substring(0, newElement.ExtraInfo.LastIndexOf("\"))
-                Dim ficherosSerie As String() = Directory.GetFiles(directorySerie, (patronFicheroSerie & "*" & ".serie"))
+                Dim ficherosSerie As String() = Directory.GetFiles(directorySerie, (patronFicheroSerie & "_*" & ".serie"))
                 If ficherosSerie.Count > 0 Then
                     Dim ficheroSerieFacturaOriginal = New FileInfo(ficherosSerie(0))
 
@@ -584,11 +583,12 @@ Public Class FacturacionElectronicaGeneral
         While (retryTimes > 0 And Not success)
             Try
                 File.Move(fileName, folderName)
+                success = True
             Catch ex As Exception
 
             End Try
 
-            If File.Exists(folderName) Then
+            If success Then
                 success = True
             Else
                 System.Threading.Thread.Sleep(1500)
