@@ -84,9 +84,9 @@ Public Class FacturacionElectronicaPdf
             clave = FacturacionElectronicaGeneral.TratarSimbolosEspeciales(objRow("NFactura"))
 
             If concatenarSerieDocumentoVenta Then
-                ' This replaces the key from the previous line, so the key becomes the counter
-                ' followed by the invoice number as stored.
-                clave = (objRow("IDContador")) & objRow("NFactura")
+                ' This extends the key from the previous line, so the key becomes the counter
+                ' followed by the treated invoice number.
+                clave = (objRow("IDContador")) & clave
             End If
 
             ' The key is the formatted date, an underscore and the key, so one invoice gives
@@ -147,7 +147,7 @@ Public Class FacturacionElectronicaPdf
 
         'Enviamos los Emails
         'OPCION: Solo Enviar
-        If opcionesGeneracion >= FirmaGeneracion.Enviar AndAlso correos IsNot Nothing AndAlso correos.Length > 0 Then
+        If opcionesGeneracion >= FirmaGeneracion.Enviar AndAlso dlgPassword IsNot Nothing AndAlso correos IsNot Nothing AndAlso correos.Length > 0 Then
             Dim log2 As Business.General.LogProcess
             log2 = FacturacionElectronicaGeneral.EnviarCorreos(dlgPassword.DatosInfo, correos)
 
@@ -233,6 +233,8 @@ Public Class FacturacionElectronicaPdf
                 Else
                     Throw New Exception(resultado)
                 End If
+            Else
+                Throw New Exception(ExpertisApp.Traslate("No se ha seleccionado una firma digital para el proceso."))
             End If
         Catch ex As Exception
             strError = ex.Message
@@ -255,9 +257,9 @@ Public Class FacturacionElectronicaPdf
             ' are changed per row.
             For Each row As DataRow In Data.Rows
                 SignatureInfoModel.FicheroFirmarOrigen = row(StrCampoFichero)
-                ' String.Replace is ordinal and ignores Option Compare Text, so only lowercase
-                ' ".pdf" is replaced, and every occurrence in the path is replaced.
-                SignatureInfoModel.FicheroFirmarDestino = CStr(row(StrCampoFichero)).Replace(".pdf", "_S.pdf")
+                ' The replace ignores case, so ".pdf" is matched in any case, and every occurrence
+                ' in the path is replaced.
+                SignatureInfoModel.FicheroFirmarDestino = Replace(CStr(row(StrCampoFichero)), ".pdf", "_S.pdf", 1, -1, CompareMethod.Text)
                 strError = FirmarPDFs(SignatureInfoModel, Certificado, urlTimeStampServer)
 
 
