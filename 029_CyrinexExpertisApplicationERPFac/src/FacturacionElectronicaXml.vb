@@ -219,6 +219,7 @@ Partial Public Class FacturacionElectronicaXml
 
         ' Leer Fichero
         Dim strReadText As String 'creamos varibles para cargar el texto leido
+        Dim encodingSalida As System.Text.Encoding = New System.Text.UTF8Encoding(False)
         Dim ficheroXML As System.IO.FileStream
         Using srFicheroR As New System.IO.StreamReader(Dato.StrRutaFichero)
             strReadText = srFicheroR.ReadToEnd 'leemos el archivo
@@ -246,6 +247,7 @@ Partial Public Class FacturacionElectronicaXml
                 'El texto sin encoding es (l.19): <?xml version="1.0"?>
 
                 strReadText = strReadText.Insert(19, " encoding=""" & dtPreferencias.Rows(0)("EncodingXML") & """")
+                encodingSalida = System.Text.Encoding.GetEncoding(CStr(dtPreferencias.Rows(0)("EncodingXML")))
 
             End If
 
@@ -282,7 +284,7 @@ Partial Public Class FacturacionElectronicaXml
 
 
         ' Insertar datos en fichero
-        Using srFicheroW As New System.IO.StreamWriter(Dato.StrRutaFichero)
+        Using srFicheroW As New System.IO.StreamWriter(Dato.StrRutaFichero, False, encodingSalida)
             srFicheroW.Write(strReadText) ' escribimos el contenido.
         End Using
     End Sub
@@ -308,12 +310,12 @@ Partial Public Class FacturacionElectronicaXml
         ' Whitespace must be kept as loaded so the signed content matches what is written to
         ' disk.
         doc.PreserveWhitespace = True
-        doc.Load(pathFicheroPdteFirma)
 
         Dim firmaXades As New Xades.XadesSignature
         Dim strFirmado As String = String.Empty
 
         Try
+            doc.Load(pathFicheroPdteFirma)
             If Not certificado Is Nothing Then
                 ' When enabled, the serial number is stored so the same certificate can be
                 ' offered next time.
