@@ -95,7 +95,8 @@ Public Class FrmParamFactElec
         If Me.MBlnLoad = False Then Me.MBlnCambio = True
     End Sub
 
-    Private Sub ChkUseLastCer_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkUseLastCer.CheckedChanged
+    Private Sub ChkUseLastCer_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkUseLastCer.CheckedChanged, _
+                                                                                RdFormatoFactXL.CheckedChanged, RdFormatoFactEPES.CheckedChanged
         If Me.MBlnLoad = False Then Me.MBlnCambio = True
     End Sub
 
