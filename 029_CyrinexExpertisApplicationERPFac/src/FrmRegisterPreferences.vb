@@ -64,12 +64,17 @@ Public Class frmRegisterPreferences
             If Length(MyDtDatosPrefer.Rows(0)("HuellaCertificado")) > 0 Then
                 Store = New Security.Cryptography.X509Certificates.X509Store("My", Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
                 Store.Open(Security.Cryptography.X509Certificates.OpenFlags.ReadOnly)
-                ' The search runs in the current user's personal store by thumbprint, and
-                ' validOnly False also matches certificates that fail chain validation.
-                Certificates = Store.Certificates.Find(Security.Cryptography.X509Certificates.X509FindType.FindByThumbprint, MyDtDatosPrefer.Rows(0)("HuellaCertificado"), False)
-                MyCertificate = Certificates.Item(0)
-                ULblDescCertificado.Text = MyCertificate.Issuer
-                Store.Close()
+                Try
+                    ' The search runs in the current user's personal store by thumbprint, and
+                    ' validOnly False also matches certificates that fail chain validation.
+                    Certificates = Store.Certificates.Find(Security.Cryptography.X509Certificates.X509FindType.FindByThumbprint, MyDtDatosPrefer.Rows(0)("HuellaCertificado"), False)
+                    If Certificates.Count > 0 Then
+                        MyCertificate = Certificates.Item(0)
+                        ULblDescCertificado.Text = MyCertificate.Issuer
+                    End If
+                Finally
+                    Store.Close()
+                End Try
             End If
         End If
         ' The data source is set before Value so the stored value can match an item in the list.
@@ -214,8 +219,11 @@ Public Class frmRegisterPreferences
     End Sub
 
     Private Sub BtnCertificado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCertificado.Click
-        MyCertificate = GaiaNetExchange.GetCertificateGaia()
-        ' MyCertificate is replaced by whatever comes back, even Nothing, but the label changes
+        Dim Picked As Security.Cryptography.X509Certificates.X509Certificate2 = GaiaNetExchange.GetCertificateGaia()
+        If Not Picked Is Nothing Then
+            MyCertificate = Picked
+        End If
+        ' MyCertificate is replaced by whatever comes back unless it is Nothing, but the label changes
         ' only for a certificate with an issuer.
         If Not MyCertificate Is Nothing AndAlso Length(MyCertificate.Issuer) > 0 Then
             ULblDescCertificado.Text = MyCertificate.Issuer
