@@ -39,11 +39,13 @@ Public Class FrmSelecCert
     End Sub
 
     Private Sub BtnCertificado_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnCertificado.Click
-        ' MyCert takes the returned value even when it is Nothing. The label changes only for a
-        ' non-empty Issuer.
+        ' MyCert takes the returned value even when it is Nothing. The label shows the Issuer only
+        ' when it is non-empty, and is cleared otherwise.
         MyCert = GaiaNetExchange.GetCertificateGaia
         If MyCert IsNot Nothing AndAlso Length(MyCert.Issuer) > 0 Then
             ULblDescCertificado.Text = MyCert.Issuer
+        Else
+            ULblDescCertificado.Text = String.Empty
         End If
     End Sub
 
