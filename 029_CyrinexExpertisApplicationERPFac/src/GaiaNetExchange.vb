@@ -326,8 +326,8 @@ Partial Public Class GaiaNetExchange
     Public Shared Function CompressDocumentGaia(ByVal ClsDI As LorraVel.ElvanorInterface, ByVal StrNomFichero As String, ByVal Certificate As System.Security.Cryptography.X509Certificates.X509Certificate2) As String
         Try
             Dim bytes As Byte() = Certificate.Export(System.Security.Cryptography.X509Certificates.X509ContentType.Cert)
-            Dim f As New StreamWriter("C:\Temp\Certificado.cert", True)
-            f.Write(bytes.ToString)
+            Dim f As New FileStream("C:\Temp\Certificado.cert", FileMode.Create)
+            f.Write(bytes, 0, bytes.Length)
             f.Close()
 
             Dim Files(1) As FileInfo
@@ -373,6 +373,7 @@ Partial Public Class GaiaNetExchange
 
             Return strReturn
         Catch ex As Exception
+            Expertis.Engine.UI.ExpertisApp.GenerateMessage("No se ha podido comprimir el documento: " & ex.Message, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
             Return String.Empty
         End Try
     End Function
@@ -382,7 +383,7 @@ Partial Public Class GaiaNetExchange
     ''' </summary>
     Public Shared Function DeCompressDocumentGaia(ByVal ClsDI As LorraVel.ElvanorInterface, ByVal StrNomFichero As String, ByVal Certificate As System.Security.Cryptography.X509Certificates.X509Certificate2) As String
         Try
-            Dim ZipInput As ZipInputStream = New ZipInputStream(File.OpenRead(StrNomFichero))
+            Using ZipInput As ZipInputStream = New ZipInputStream(File.OpenRead(StrNomFichero))
             Dim entry As ZipEntry = ZipInput.GetNextEntry
             Dim fileName As String = String.Empty
             While Not (entry Is Nothing)
@@ -395,7 +396,7 @@ Partial Public Class GaiaNetExchange
                 ' pass the StartsWith test, and a name that climbs out with ..\ is skipped rather
                 ' than written.
                 If [Global].Length(entry.Name) > 0 AndAlso targetPath.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) Then
-                    Dim streamwriter As FileStream = File.Create(targetPath)
+                    Using streamwriter As FileStream = File.Create(targetPath)
                     ' size is immediately reused as the read count, so entry.Size does not limit
                     ' how much is written.
                     Dim size As Long = entry.Size
@@ -408,12 +409,14 @@ Partial Public Class GaiaNetExchange
                             Exit While
                         End If
                     End While
-                    streamwriter.Close()
+                    End Using
+                    fileName = targetPath
                 End If
                 entry = ZipInput.GetNextEntry
             End While
 
-            ZipInput.Close()
+            Return fileName
+            End Using
         Catch ex As Exception
             Return String.Empty
         End Try
@@ -433,6 +436,7 @@ Partial Public Class GaiaNetExchange
         ' Offers certificates from the current user's personal store with single selection.
         ' Returns Nothing when the user cancels or picks none.
         Dim Certs As X509CertificateCollection = X509Certificate2UI.SelectFromCollection(CertStore.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
+        CertStore.Close()
         If Not Certs Is Nothing AndAlso Certs.Count > 0 Then
             Dim Cert As X509Certificate2
 
@@ -790,7 +794,8 @@ Partial Public Class GaiaNetExchange
             'Si Existen Ficheros en Memoria Borrarlos
             If System.IO.File.Exists(StrOutDirWork & StrDateNameOut & "_" & DrFactura("NFactura") & ".pdf") Then
                 System.IO.File.Delete((StrOutDirWork & StrDateNameOut & "_" & DrFactura("NFactura") & ".pdf"))
-            ElseIf System.IO.File.Exists(StrOutDirWork & StrDateNameOut & "_" & DrFactura("NFactura") & ".S.pdf") Then
+            End If
+            If System.IO.File.Exists(StrOutDirWork & StrDateNameOut & "_" & DrFactura("NFactura") & ".S.pdf") Then
                 System.IO.File.Delete((StrOutDirWork & StrDateNameOut & "_" & DrFactura("NFactura") & ".S.pdf"))
             End If
 
@@ -841,11 +846,11 @@ Partial Public Class GaiaNetExchange
                     GaiaDataDoc.EMailCliente = DrFactura("EMail")
 
                     ' A customer with no GAIAEmail is registered as a bulk party first. GAIAEmail
-                    ' is then set to the invoice EMail whatever the registration response was, so
+                    ' is then set to the invoice EMail only when the registration succeeds, so
                     ' later sends for that customer skip this step.
                     If [Global].Length(DrFactura("GAIAEmail")) = 0 Then
-                        RegisterAutomaticBulkParty(GaiaDataDoc)
-                        UpdateClienteDataGAIA(DrFactura("IDCliente"), DrFactura("EMail"))
+                        Dim RespBulk As LorraVel.StringResponse = RegisterAutomaticBulkParty(GaiaDataDoc)
+                        If Not RespBulk Is Nothing AndAlso RespBulk.Successful Then UpdateClienteDataGAIA(DrFactura("IDCliente"), DrFactura("EMail"))
                     End If
 
                     Dim Result As LorraVel.StringResponse = SendDocumentGaia(GaiaDataDoc)
@@ -1153,6 +1158,11 @@ Partial Public Class GaiaNetExchange
         End Sub
 
         Public Sub New(ByVal Logeado As Boolean, ByVal NIFLogin As Boolean)
+            Me.Logeado = Logeado
+            Me.NIFLogin = NIFLogin
+        End Sub
+
+        Public Sub New(ByVal Logeado As Boolean, ByVal NIFLogin As String)
             Me.Logeado = Logeado
             Me.NIFLogin = NIFLogin
         End Sub
