@@ -53,6 +53,7 @@ Public Class LogDataGAIA
                         aWin.Texto = GridDataGAIA.GetValue("MessageError") & String.Empty
                         aWin.SoloLectura = True
                         aWin.ShowDialog()
+                        aWin.Dispose()
                 End Select
             End If
         End If
