@@ -62,11 +62,11 @@ Public Class MntoCorreos
         Dim datos As New SmtpServerInfo
         Dim frmPassword As FrmPassword
 
-        datos.SmtpServerName = CStr(Me.Grid.GetValue("SmtpServer"))
-        datos.SmtpServerPort = CType(Me.Grid.GetValue("PortServer"), Nullable(Of Integer))
-        datos.UseSSL = CType(Me.Grid.GetValue("UseSSL"), Nullable(Of Boolean))
-        datos.UserMail = CStr(Me.Grid.GetValue("Correo"))
-        datos.UserName = CStr(Me.Grid.GetValue("UserName"))
+        datos.SmtpServerName = CStr(ValorGrid(Me.Grid.GetValue("SmtpServer")))
+        datos.SmtpServerPort = CType(ValorGrid(Me.Grid.GetValue("PortServer")), Nullable(Of Integer))
+        datos.UseSSL = CType(ValorGrid(Me.Grid.GetValue("UseSSL")), Nullable(Of Boolean))
+        datos.UserMail = CStr(ValorGrid(Me.Grid.GetValue("Correo")))
+        datos.UserName = CStr(ValorGrid(Me.Grid.GetValue("UserName")))
 
         frmPassword = New FrmPassword()
         frmPassword.Text = "Introduzca Usuario y Contraseña de la Cuenta de Correo: " & datos.UserMail
@@ -91,7 +91,13 @@ Public Class MntoCorreos
                 Correos.TratarMailLog(log)
             End If
         End If
+        frmPassword.Dispose()
     End Sub
+
+    Private Shared Function ValorGrid(ByVal valor As Object) As Object
+        If IsDBNull(valor) Then Return Nothing
+        Return valor
+    End Function
 
     ''' <summary>
     ''' Must keep the same signature as Correos.SendTestMail so the progress form can call it.
