@@ -77,12 +77,13 @@ Public Class clsDescargarQ43
                     ' The folder dialog appears only when no folder is configured, and cancelling
                     ' it leaves before any download.
                     If strRutaDirectorio.Length = 0 Then
-                        Dim frm As New frmRutaDescargaFicheros()
+                        Using frm As New frmRutaDescargaFicheros()
                         If frm.ShowDialog() = DialogResult.OK Then
                             strPathFicheros = frm.PathFicheros
                         Else
                             Exit Sub
                         End If
+                        End Using
                     End If
 
                     'Inicializamos los datos para obtener los documentos.
