@@ -68,17 +68,21 @@ Public Class frmLoginGAIA
 
     Private Sub frmLoginGAIA_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If Length(Me.TxtUsuario.Text) > 0 Then
-            Me.TxtUsuario.Focus()
-        Else
             Me.TxtPassword.Focus()
+        Else
+            Me.TxtUsuario.Focus()
         End If
     End Sub
 
     Private Sub frmLoginGAIA_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' DialogResult is still None only when closing by Escape or the window box. The buttons
         ' set it first, so their close is not asked twice.
-        If Me.DialogResult = Windows.Forms.DialogResult.None AndAlso ExpertisApp.GenerateMessage("¿Está seguro que desea salir?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        If Me.DialogResult = Windows.Forms.DialogResult.None Then
+            If ExpertisApp.GenerateMessage("¿Está seguro que desea salir?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Else
+                e.Cancel = True
+            End If
         End If
     End Sub
 
