@@ -72,6 +72,8 @@ Public Class frmRegisterClienteGAIA
         If Me.DialogResult = DialogResult.None Then
             If ExpertisApp.GenerateMessage("¿Está seguro que desea salir?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 Me.DialogResult = DialogResult.Cancel
+            Else
+                e.Cancel = True
             End If
         End If
     End Sub
