@@ -170,11 +170,13 @@ Public Class frmSendDocumentGAIA
 
     Private Sub BtnCertificado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCertificado.Click
 
-        ' MyCert takes whatever this call returns, even Nothing. The label only changes when
-        ' an issuer is present.
+        ' MyCert takes whatever this call returns, even Nothing. The label is cleared when
+        ' no issuer is present.
         MyCert = GaiaNetExchange.GetCertificateGaia()
         If Not MyCert Is Nothing AndAlso Length(MyCert.Issuer) > 0 Then
             ULblDescCertificado.Text = MyCert.Issuer
+        Else
+            ULblDescCertificado.Text = String.Empty
         End If
 
     End Sub
