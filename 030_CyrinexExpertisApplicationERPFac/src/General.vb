@@ -102,7 +102,7 @@ Public Module General
 
     If Not IsNothing(Marcado) AndAlso Marcado.Length > 0 Then
 
-      oCursor = Cursors.WaitCursor
+      Cursor.Current = Cursors.WaitCursor
 
       If ExpertisApp.GenerateMessage("Se va a proceder a la Facturación de las líneas seleccionadas. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
 
@@ -129,7 +129,7 @@ Public Module General
           oRes = oDataEngine.RunProcess(GetType(PrcAutofacturacionCompra), DataAuto)
         End If
 
-        oCursor = Cursors.Default
+        Cursor.Current = Cursors.Default
 
         ' The proposal is shown only when it has rows. Otherwise the log of the proposal run is
         ' shown instead.
@@ -139,7 +139,7 @@ Public Module General
           Dim result As DialogResult = frmFactProv.AbrirFormulario(oRes.PropuestaFacturas)
 
           If result = DialogResult.OK Then
-            oCursor = Cursors.WaitCursor
+            Cursor.Current = Cursors.WaitCursor
 
             ' Saving runs only after the user accepts the proposal, and it reuses the proposal
             ' result.
@@ -149,7 +149,7 @@ Public Module General
 
             TratarLog(oResultActualizarFacturas.Log, EnumTipoDocumentoCreado.Factura, True, True, Nothing)
 
-            oCursor = Cursors.Default
+            Cursor.Current = Cursors.Default
 
           Else
             ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -157,7 +157,7 @@ Public Module General
 
         Else
           ExpertisApp.GenerateMessage("No se ha podido generar la Factura.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-          TratarLog(oRes.Log, EnumTipoDocumentoCreado.Factura, True, False, Nothing)
+          If Not IsNothing(oRes) Then TratarLog(oRes.Log, EnumTipoDocumentoCreado.Factura, True, False, Nothing)
         End If
 
       Else
