@@ -67,7 +67,7 @@ Public Module General
 
         If Not IsNothing(drMarcados) AndAlso drMarcados.Length > 0 Then
 
-            oCursor = Cursors.WaitCursor
+            Cursor.Current = Cursors.WaitCursor
 
             If LornezoApp.GenerateMessage("Se va a proceder a la Facturación de las líneas seleccionadas. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
 
@@ -116,7 +116,7 @@ Public Module General
 
                 End If
 
-                oCursor = Cursors.Default
+                Cursor.Current = Cursors.Default
 
                 If dFacturacionSinPropuesta Then
 
@@ -132,7 +132,7 @@ Public Module General
                             Dim oDataPrcActFactura As dataPrcActualizarFactura
                             Dim oResultFact_Act As ResultFacturacion
 
-                            oCursor = Cursors.WaitCursor
+                            Cursor.Current = Cursors.WaitCursor
 
                             ' The whole first result is passed on, not only the table shown to the
                             ' user.
@@ -141,7 +141,7 @@ Public Module General
 
                             TratarLog(oResultFact_Act.Log, enumTipoDocumentoCreado.Factura, True, True)
 
-                            oCursor = Cursors.Default
+                            Cursor.Current = Cursors.Default
 
                         Else
 
@@ -173,7 +173,7 @@ Public Module General
                     ' is the final result.
                     TratarLog(oResultFact.Log, enumTipoDocumentoCreado.Factura, True, True)
 
-                    oCursor = Cursors.Default
+                    Cursor.Current = Cursors.Default
 
                 End If
 
