@@ -75,6 +75,7 @@ Partial Public Class MntoFacturaVenta : Inherits SimpleMnto
         frm.NFactura = CurrentRow("NFactura")
         frm.IDFactura = CurrentRow("IDFactura")
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
 #Region " Contabilizado "
