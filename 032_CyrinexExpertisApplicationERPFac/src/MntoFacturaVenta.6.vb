@@ -35,11 +35,11 @@ Partial Public Class MntoFacturaVenta
                 ' keeps whatever value it held before.
                 Contabilizado = Me.CurrentRow("estado") = enumfvcEstado.enumfvcEstContabilizado
             End If
-            ' The double negation reduces to: posted, manual VAT, manual due date, a promoted
-            ' gift line, or a promoted line taken from a delivery-note line. In any of those
-            ' cases the per-column rules below apply. Otherwise only DescArticulo and
-            ' DescRefCliente stay editable.
-            If Not (Not (Contabilizado OrElse Me.chkIVAManual.Checked OrElse Me.chkVencimientoManual.Checked) AndAlso _
+            ' The condition holds when the invoice is not posted, VAT and due date are not
+            ' manual, and the line is neither a promoted gift line nor a promoted line taken
+            ' from a delivery-note line. In that case the per-column rules below apply.
+            ' Otherwise only DescArticulo and DescRefCliente stay editable.
+            If (Not (Contabilizado OrElse Me.chkIVAManual.Checked OrElse Me.chkVencimientoManual.Checked) AndAlso _
                     Not (Length(.GetValue("IDPromocion")) > 0 And .GetValue("Regalo")) AndAlso _
                     Not (Length(.GetValue("IDPromocion")) > 0 And Length(.GetValue("IDLineaAlbaran")) > 0)) Then
                 ' Lines not coming from a delivery note may still change quantity and units.
@@ -198,8 +198,8 @@ Partial Public Class MntoFacturaVenta
                                 Circuito.Venta, "FacturaVentaImpuesto", "vFrmMntoFacturaVentaImpuestos", _
                                 "tbFacturaVentaLinea", "FechaFactura", "IDFactura", bImpuestosBloqueados)
                         End Select
-                    Else
-                        Select Case col.Key
+                    ElseIf Not IsNothing(.CurrentColumn) Then
+                        Select Case .CurrentColumn.Key
                             Case "Impuestos"
                                 bContabilizada = Me.CurrentRow("Estado") <> enumContabilizado.NoContabilizado
                                 bImpuestosBloqueados = bContabilizada OrElse _
