@@ -199,7 +199,7 @@ Public Class CISearchDocu
         Dim obj As Cyrinex.Expertis.Business.GD.DcmMaestroDocumento
 
         If UsrPanelPpal1.Grid.RecordCount > 0 Then
-            If UsrPanelPpal1.Grid.CheckedRecordsCount >= 0 Then
+            If UsrPanelPpal1.Grid.CheckedRecordsCount > 0 Then
                 If ExpertisApp.GenerateMessage("Se vincularán las líneas seleccionadas con la entidad -|-. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Question, mstrEntidadExterna) = DialogResult.Yes Then
                     Me.Cursor = Cursors.WaitCursor
 
@@ -238,7 +238,7 @@ Public Class CISearchDocu
         Dim strNomFichError As String = String.Empty
         Dim i As Integer
         If UsrPanelPpal1.Grid.RecordCount > 0 Then
-            If UsrPanelPpal1.Grid.CheckedRecordsCount >= 0 Then
+            If UsrPanelPpal1.Grid.CheckedRecordsCount > 0 Then
                 i = 0
                 Dim dt As DataTable = UsrPanelPpal1.Grid.CheckedRecords
                 ComprobarColumnCorrecto(dt, intAccion, strNomFichError, i)
