@@ -58,7 +58,7 @@ Public Class FrmAltaDocumento
         ' "informe.final".
         If Length(mPath) > 0 Then
             Dim i As Integer = InStrRev(mPath, ".", , CompareMethod.Text)
-            If i > 0 Then
+            If i > InStrRev(mPath, "\", , CompareMethod.Text) Then
                 strDescDoc = Mid(mPath, 1, i - 1)
             Else
                 strDescDoc = mPath
