@@ -49,7 +49,7 @@ Partial Public Class FrmPropiedadesFichero
         '
         'Grid
         '
-        Me.Grid.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.[True]
+        Me.Grid.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.[False]
         Me.Grid.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.[True]
         Grid_DesignTimeLayout.LayoutString = "<GridEXLayoutData><RootTable><Columns Collection=""true""><Column0 ID=""IdDocumento""><Caption>IdDocumento</Caption><DataMember>IdDocumento</DataMember><EditType>NoEdit</EditType><Key>IdDocumento</Key><Position>0</Position><Selectable>False</Selectable></Column0><Column1 ID=""IdPropiedad""><Caption>IdPropiedad</Caption><DataMember>IdPropiedad</DataMember><EditType>NoEdit</EditType><Key>IdPropiedad</Key><Position>1</Position><Selectable>False</Selectable></Column1><Column2 ID=""DescPropiedad""><Caption>DescPropiedad</Caption><DataMember>DescPropiedad</DataMember><EditType>NoEdit</EditType><Key>DescPropiedad</Key><Position>2</Position><Selectable>False</Selectable><Width>237</Width></Column2><Column3 ID=""Valor""><Caption>Valor</Caption><DataMember>Valor</DataMember><Key>Valor</Key><Position>3</Position><Width>239</Width></Column3></Columns><GroupCondition ID="""" /><SortKeys Collection=""true""><SortKey0 ID=""SortKey0""><ColIndex>1</ColIndex></SortKey0></SortKeys></RootTable></GridEXLayoutData>"
         Me.Grid.DesignTimeLayout = Grid_DesignTimeLayout
