@@ -380,11 +380,11 @@ Public Class MntoDocumentos
         Select Case tbp.Key
             Case "Propiedades"
                 ' The old filter is cleared first so rows from a previous type are not kept.
-                CType(GridPropiedades.DataSource, DataTable).DefaultView.RowFilter = ""
+                If Not GridPropiedades.DataSource Is Nothing Then CType(GridPropiedades.DataSource, DataTable).DefaultView.RowFilter = ""
                 If Length(AdvTipoDocumento.Text) > 0 Then
                     f = New Filter
                     f.Add("IDTipoDocumento", FilterOperator.Equal, AdvTipoDocumento.Text)
-                    CType(GridPropiedades.DataSource, DataTable).DefaultView.RowFilter = f.Compose(New AdoFilterComposer)
+                    If Not GridPropiedades.DataSource Is Nothing Then CType(GridPropiedades.DataSource, DataTable).DefaultView.RowFilter = f.Compose(New AdoFilterComposer)
                 Else
                     ' With no type chosen, the property grid is unbound.
                     GridPropiedades.DataSource = Nothing
