@@ -20,6 +20,8 @@ Public Class MntoPropiedad
 
             If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                 CmbIDPropiedadMadre.DataSource = dt
+            Else
+                CmbIDPropiedadMadre.DataSource = Nothing
             End If
         End If
     End Sub
