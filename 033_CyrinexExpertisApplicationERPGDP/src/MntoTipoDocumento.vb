@@ -113,8 +113,8 @@ Partial Public Class MntoTipoDocumento
         With GridPropiedades
             dtPropiedadMadre = CargarPropMadre(.GetValue("IdPropiedad"), .GetValue("IdTipoDocumento"))
 
-            ' With no rows returned, the dropdown keeps whatever it was bound to before.
-            If Not dtPropiedadMadre Is Nothing AndAlso dtPropiedadMadre.Rows.Count > 0 Then
+            ' With no table returned, the dropdown keeps whatever it was bound to before.
+            If Not dtPropiedadMadre Is Nothing Then
                 'Tenemos que rellenar la grid de Campos Nombre del fichero 
                 CType(.Columns("IDPropiedadMadre").DropDown, Janus.Windows.GridEX.GridEXDropDown).SetDataBinding(dtPropiedadMadre, String.Empty)
             End If
@@ -193,19 +193,21 @@ Partial Public Class MntoTipoDocumento
     End Sub
 
     Private Sub cmbUrlOrigen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbUrlOrigen.Click
-        Dim opf As New OpenFileDialog
-        If opf.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Only the chosen path is stored in the bound text box. The file itself is not
-            ' opened here.
-            Me.TxtURLOrigen.Text = opf.FileName
-        End If
+        Using opf As New OpenFileDialog
+            If opf.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ' Only the chosen path is stored in the bound text box. The file itself is not
+                ' opened here.
+                Me.TxtURLOrigen.Text = opf.FileName
+            End If
+        End Using
     End Sub
 
     Private Sub cmbUrlDestino_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbUrlDestino.Click
-        Dim FB As New FolderBrowserDialog
-        If FB.ShowDialog = DialogResult.OK Then
-            ' The selected folder path goes into the bound destination field as is.
-            Me.txtURLDestino.Text = FB.SelectedPath
-        End If
+        Using FB As New FolderBrowserDialog
+            If FB.ShowDialog = DialogResult.OK Then
+                ' The selected folder path goes into the bound destination field as is.
+                Me.txtURLDestino.Text = FB.SelectedPath
+            End If
+        End Using
     End Sub
 End Class
