@@ -118,7 +118,7 @@ Public Class UsrPanelPpalAuto
         Dim strFiles() As String
         Dim strFile As String
         Dim drFich As DataRow
-        Dim intId As Integer = 0
+        Dim intId As Integer = dtFicheros.Rows.Count
         Dim strNDoc As String
 
 
