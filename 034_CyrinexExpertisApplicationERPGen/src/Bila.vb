@@ -184,15 +184,16 @@ Public Class Bila
             ' makes the check case-insensitive, so ".JAR" also matches.
             If NombrePrograma = cnPROGRAMA_JAVA AndAlso Path.HasExtension(parameters(0)) AndAlso Path.GetExtension(parameters(0)) = cnEXTENSION_JAR Then lOpcionesProgama = cnOPCION_JAVA_JAR & Space(1)
 
-            Dim p As New Process()
-            p.EnableRaisingEvents = False
-            p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            p.StartInfo.FileName = NombrePrograma
-            p.StartInfo.Arguments = lOpcionesProgama & lParameters
-            p.Start()
-            ' The caller blocks until the module exits. Success is judged afterwards only by
-            ' which output files exist.
-            p.WaitForExit()
+            Using p As New Process()
+                p.EnableRaisingEvents = False
+                p.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                p.StartInfo.FileName = NombrePrograma
+                p.StartInfo.Arguments = lOpcionesProgama & lParameters
+                p.Start()
+                ' The caller blocks until the module exits. Success is judged afterwards only by
+                ' which output files exist.
+                p.WaitForExit()
+            End Using
 
         End If
 
