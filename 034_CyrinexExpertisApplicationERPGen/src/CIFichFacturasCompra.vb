@@ -52,8 +52,8 @@ Public Class CIFichFacturasCompra
 
         e.Filter.Add("IDFactura", FilterOperator.MoreThanOrEqual, Me.AdvFacturaDesde.Value)
         e.Filter.Add("IDFactura", FilterOperator.LessThanOrEqual, Me.AdvFacturaHasta.Value)
-        e.Filter.Add("FechaFactura", FilterOperator.MoreThanOrEqual, Me.ClbFechaFactDesde.Value, FilterType.Numeric)
-        e.Filter.Add("FechaFactura", FilterOperator.LessThanOrEqual, Me.ClbFechaFactHasta.Value, FilterType.Numeric)
+        e.Filter.Add("FechaFactura", FilterOperator.MoreThanOrEqual, Me.ClbFechaFactDesde.Value, FilterType.DateTime)
+        e.Filter.Add("FechaFactura", FilterOperator.LessThanOrEqual, Me.ClbFechaFactHasta.Value, FilterType.DateTime)
         e.Filter.Add("IDProveedor", FilterOperator.Equal, Me.AdvProveedor.Value)
         e.Filter.Add("IDPais", FilterOperator.Equal, Me.AdvPais.Value)
         e.Filter.Add("IDFacturaRectificada", FilterOperator.Equal, Me.AdvFactRectif.Value)
