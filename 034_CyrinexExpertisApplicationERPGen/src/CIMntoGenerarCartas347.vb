@@ -245,11 +245,6 @@ Public Class CIMntoGenerarCartas347
                             optMail.Mails(IndiceMails).Mensaje = frmSendMail.Mensaje
                             optMail.Mails(IndiceMails).FicheroAdjunto = Fichero
 
-                            'BORRAR FICHEROS TEMPORALES
-                            If IO.File.Exists(ExpertisApp.Path() & "\RptOfertaComercial-" & dr("NIFDeclarado") & ".pdf") Then
-                                System.IO.File.Delete(ExpertisApp.Path() & "\RptOfertaComercial-" & dr("NIFDeclarado") & ".pdf")
-                            End If
-
                             IndiceMails += 1
                         Next
 
@@ -262,6 +257,13 @@ Public Class CIMntoGenerarCartas347
 
                             Dim mlProcess As LogProcess = FactElecCorreo.Correos.SendMail(optMail)
                             FactElecCorreo.Correos.TratarMailLog(mlProcess)
+
+                            'BORRAR FICHEROS TEMPORALES
+                            For Each mail As EmailInfo In optMail.Mails
+                                If IO.File.Exists(mail.FicheroAdjunto) Then
+                                    System.IO.File.Delete(mail.FicheroAdjunto)
+                                End If
+                            Next
 
                         Else
                             ExpertisApp.GenerateMessage("Se canceló el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -309,6 +311,8 @@ Public Class CIMntoGenerarCartas347
 
                 If flt.Count > 0 Then
                     MDtClientes.DefaultView.RowFilter = flt.Compose(New AdoFilterComposer)
+                Else
+                    MDtClientes.DefaultView.RowFilter = String.Empty
                 End If
 
                 ' The check column is added once per table, so requerying the same table does not
@@ -329,6 +333,8 @@ Public Class CIMntoGenerarCartas347
 
                 If flt.Count > 0 Then
                     MDtProveedores.DefaultView.RowFilter = flt.Compose(New AdoFilterComposer)
+                Else
+                    MDtProveedores.DefaultView.RowFilter = String.Empty
                 End If
 
                 If Not MDtProveedores.Columns.Contains("Expertis.CheckValue") Then Me.GridProveedores.AddCheckColumnToDataSource(MDtProveedores, Nothing)
