@@ -83,7 +83,7 @@ Partial Public Class FrmFicherosDeclaracionDatos
         Me.ntxtInversionBIRED2.Name = "ntxtInversionBIRED2"
         Me.ntxtInversionBIRED2.Size = New System.Drawing.Size(100, 21)
         Me.ntxtInversionBIRED2.TabIndex = 42
-        Me.TryDataBinding(Me.ntxtInversionBIRED, New System.Windows.Forms.Binding("Text", Me, "Deducible_InversionBIRED", True))
+        Me.TryDataBinding(Me.ntxtInversionBIRED, New System.Windows.Forms.Binding("Text", Me, "Deducible_InversionBISRED", True))
         Me.ntxtInversionBIRED.DisabledBackColor = System.Drawing.Color.White
         Me.ntxtInversionBIRED.Location = New System.Drawing.Point(237, 6)
         Me.ntxtInversionBIRED.Name = "ntxtInversionBIRED"
@@ -223,7 +223,7 @@ Partial Public Class FrmFicherosDeclaracionDatos
         Me.ntxtGastoBIRED2.Name = "ntxtGastoBIRED2"
         Me.ntxtGastoBIRED2.Size = New System.Drawing.Size(100, 21)
         Me.ntxtGastoBIRED2.TabIndex = 22
-        Me.TryDataBinding(Me.ntxtGastoBIRED, New System.Windows.Forms.Binding("Text", Me, "Deducible_GastoBIRED", True))
+        Me.TryDataBinding(Me.ntxtGastoBIRED, New System.Windows.Forms.Binding("Text", Me, "Deducible_GastoBISRED", True))
         Me.ntxtGastoBIRED.DisabledBackColor = System.Drawing.Color.White
         Me.ntxtGastoBIRED.Location = New System.Drawing.Point(237, 6)
         Me.ntxtGastoBIRED.Name = "ntxtGastoBIRED"
