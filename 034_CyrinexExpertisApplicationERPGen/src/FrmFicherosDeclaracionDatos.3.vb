@@ -140,7 +140,13 @@ Partial Public Class FrmFicherosDeclaracionDatos
         ' Converts the displayed values back to stored units before UpdateChanges. Reversing these
         ' two calls would save values that are 100 or 1,000,000 times too small.
         FormatNumbers(False)
-        UpdateChanges()
+        Try
+            UpdateChanges()
+        Finally
+            ' Returns the boxes to display units so a repeated save starts from the same values.
+            BlnAplicarFormat = True
+            FormatNumbers()
+        End Try
     End Sub
 
     ''' <summary>
