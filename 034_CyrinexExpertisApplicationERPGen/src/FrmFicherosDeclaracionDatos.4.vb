@@ -140,7 +140,7 @@ Partial Public Class FrmFicherosDeclaracionDatos
         CalcularTotalDevengada()
     End Sub
 
-    Private Sub ntxtRGBISRED_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ntxtRGBISRED.Click
+    Private Sub ntxtRGBISRED_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ntxtRGBISRED.Validated
         ntxtRGCuotaSRED.Value = ntxtRGBISRED.Value * ntxtRGTipoSRED.Value / 100
         CalcularTotalDevengada()
     End Sub
