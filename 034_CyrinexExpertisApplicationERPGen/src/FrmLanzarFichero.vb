@@ -307,9 +307,9 @@ Public Class FrmLanzarFichero
 
         If Not dtParam Is Nothing Then
             If dtParam.Rows.Count > 0 Then
-                ' Only the state of the first row decides whether to save. When it is Modified,
-                ' the whole table is passed to Update.
-                If dtParam.Rows(0).RowState = DataRowState.Modified Then
+                ' Saving happens when any row is Modified. Then the whole table is passed to
+                ' Update.
+                If Not dtParam.GetChanges(DataRowState.Modified) Is Nothing Then
                     BEParam = New FicheroParametros
 
                     BEParam.Update(dtParam)
