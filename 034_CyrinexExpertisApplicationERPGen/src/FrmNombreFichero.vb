@@ -37,10 +37,10 @@ Public Class FrmNombreFichero
             Dim infoFic As New FileInfo(StrRutaFichero & TxtNomFichero.Text)
             StrNomFichero = TxtNomFichero.Text
 
-            ' The name is cut at the first dot, not the last. For example, "mod.303.txt" becomes
-            ' "mod".
-            If Length(infoFic.Extension) > 0 Then
-                StrNomFichero = StrNomFichero.Substring(0, StrNomFichero.IndexOf("."))
+            ' The name is cut at the last dot. For example, "mod.303.txt" becomes
+            ' "mod.303".
+            If Length(infoFic.Extension) > 0 AndAlso StrNomFichero.LastIndexOf(".") > 0 Then
+                StrNomFichero = StrNomFichero.Substring(0, StrNomFichero.LastIndexOf("."))
             End If
 
             ' The check uses the name without its extension, so typing "informe.txt" tests whether
