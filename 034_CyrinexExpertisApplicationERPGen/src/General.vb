@@ -168,7 +168,7 @@ Public Class General
         Dim StrMsgError As String
         Dim FileInf As FileInfo
         Dim StrNombreFichero As String
-        Dim stwFicheroTexto As StreamWriter
+        Dim stwFicheroTexto As StreamWriter = Nothing
 
 
         Try
@@ -209,7 +209,7 @@ Public Class General
                                 Case enumFichDelimFila.Retorno_y_avance_de_carro_CR_LF
                                     stwFicheroTexto.Write(row("Linea") & Chr(13) + Chr(10))
                                 Case enumFichDelimFila.Retorno_de_carro_CR
-                                    stwFicheroTexto.Write(row("Linea") & Chr(13) + Chr(10))
+                                    stwFicheroTexto.Write(row("Linea") & Chr(13))
                                 Case enumFichDelimFila.Avance_de_carro_LF
                                     stwFicheroTexto.Write(row("Linea") & Chr(10))
                                 Case enumFichDelimFila.Punto_y_coma
@@ -232,7 +232,7 @@ Public Class General
                             Case enumFichDelimFila.Retorno_y_avance_de_carro_CR_LF
                                 strDelimitadorLinea = vbCrLf
                             Case enumFichDelimFila.Retorno_de_carro_CR
-                                strDelimitadorLinea = vbCrLf
+                                strDelimitadorLinea = vbCr
                             Case enumFichDelimFila.Avance_de_carro_LF
                                 strDelimitadorLinea = vbLf
                             Case enumFichDelimFila.Punto_y_coma
@@ -259,7 +259,7 @@ Public Class General
                             If strLineas.Length > 0 Then
                                 strCabecera = strCabecera.Replace("#VARIABLE#", strLineas)
                             Else
-                                stwFicheroTexto.Write(StDatos.DtDatos.Rows(0).Item("Linea") & strDelimitadorLinea)
+                                strCabecera = strCabecera.Replace("#VARIABLE#", String.Empty)
                             End If
 
                             stwFicheroTexto.Write(strCabecera & strDelimitadorLinea)
@@ -308,8 +308,8 @@ Public Class General
                         ' at index 10 gives 10 + 5 = 15, so the expression becomes attributes
                         ' of that element.
                         Posicion = strLinea.IndexOf("<" & dtParam.Rows(0).Item("NombreCampo") & ">", 0)
-                        Posicion += Len(dtParam.Rows(0).Item("NombreCampo")) + 1
-                        If Length(dtParam.Rows(0).Item("Expresion")) > 0 Then
+                        If Posicion >= 0 AndAlso Length(dtParam.Rows(0).Item("Expresion")) > 0 Then
+                            Posicion += Len(dtParam.Rows(0).Item("NombreCampo")) + 1
                             strLinea = strLinea.Insert(Posicion, " " & dtParam.Rows(0).Item("Expresion"))
                         End If
                     End If
@@ -359,6 +359,7 @@ Public Class General
 
         Catch ex As Exception
             StrMsgError = ex.Message
+            If Not stwFicheroTexto Is Nothing Then stwFicheroTexto.Close()
         End Try
 
         Return StrMsgError
