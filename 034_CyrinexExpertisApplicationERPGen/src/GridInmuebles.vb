@@ -105,6 +105,7 @@ Public Class GridInmuebles
                             If Frm.ShowDialog() = DialogResult.OK Then
                                 PonerDatos(Frm.DatosDireccion)
                             End If
+                            Frm.Dispose()
                         Case Else
                     End Select
 
