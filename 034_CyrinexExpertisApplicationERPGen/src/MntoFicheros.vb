@@ -374,13 +374,6 @@ Public Class MntoFicheros
             Me.BtnEstructura.Visible = True
         End If
 
-        ' The output folder shown in the header comes from the first template line. With no
-        ' lines it is cleared.
-        If Me.MDtGrid IsNot Nothing AndAlso Me.MDtGrid.Rows.Count > 0 Then
-            Me.TxtRutaFichero.Text = Nz(Me.MDtGrid.Rows(0)("RutaFichero"), String.Empty)
-        Else
-            Me.TxtRutaFichero.Text = String.Empty
-        End If
     End Sub
 
     ' Cargar Filtros del formulario
@@ -411,19 +404,21 @@ Public Class MntoFicheros
         Row("Value") = -3
         Me.MDtFiltros.Rows.Add(Row)
         If Nz(Me.CurrentRow("TipoSalida"), 0) = enumTipoSalidaFicheroDeclaracion.NoXML OrElse Nz(Me.CurrentRow("TipoSalida"), 0) = enumTipoSalidaFicheroDeclaracion.XMLOnlyData Then
-            ' This assumes MDtGrid is set. Sorting by Pagina places equal pages next to each
-            ' other, so comparing with the previous page alone is enough to add each page only
-            ' once.
-            ArrRows = Me.MDtGrid.Select("", "Pagina")
-            For Each Row2 In ArrRows
-                If StrPag <> Row2("Pagina") Then
-                    StrPag = Row2("Pagina")
-                    Row3 = Me.MDtFiltros.NewRow
-                    Row3("Text") = "Página: " & Row2("Pagina")
-                    Row3("Value") = Row2("Pagina")
-                    Me.MDtFiltros.Rows.Add(Row3)
-                End If
-            Next
+            ' Page entries are added only when MDtGrid is set. Sorting by Pagina places equal
+            ' pages next to each other, so comparing with the previous page alone is enough to
+            ' add each page only once.
+            If Me.MDtGrid IsNot Nothing Then
+                ArrRows = Me.MDtGrid.Select("", "Pagina")
+                For Each Row2 In ArrRows
+                    If StrPag <> Row2("Pagina") Then
+                        StrPag = Row2("Pagina")
+                        Row3 = Me.MDtFiltros.NewRow
+                        Row3("Text") = "Página: " & Row2("Pagina")
+                        Row3("Value") = Row2("Pagina")
+                        Me.MDtFiltros.Rows.Add(Row3)
+                    End If
+                Next
+            End If
         ElseIf Nz(Me.CurrentRow("TipoSalida"), 0) = enumTipoSalidaFicheroDeclaracion.XMLCompleto Then
             Row3 = Me.MDtFiltros.NewRow
             Row3("Text") = "Ver Sólo Tipo Encabezados XML"
@@ -727,10 +722,10 @@ Public Class MntoFicheros
     Private Sub GetGridSource()
         Dim Dt As DataTable
 
-        ' Binds only when the model has lines. With none, the grid keeps its current
-        ' DataSource.
+        ' Binds the model's lines, even when the model has none, so no previous model's
+        ' lines remain in the grid.
         Dt = New FicherosModeloDetalle().Filter(New FilterItem("IDTipoFichero", FilterOperator.Equal, Me.CurrentRow("IDModelo")), Nothing)
-        If Not Dt Is Nothing AndAlso Dt.Rows.Count > 0 Then Me.GrdDatosPlantilla.DataSource = Dt
+        If Not Dt Is Nothing Then Me.GrdDatosPlantilla.DataSource = Dt
     End Sub
 
     ' Activar Formulario
@@ -756,10 +751,17 @@ Public Class MntoFicheros
     ' Cargar criterio de Búsqueda Realizado
     Private Sub MntoFicheros_Navigated(ByVal sender As Object, ByVal e As Engine.UI.NavigatedEventArgs) Handles MyBase.Navigated
         ' The order matters. The grid source is loaded first, MDtGrid keeps the full table,
-        ' ConfigForm sets the columns, the defaults and filter list then read the new data,
-        ' and -1 shows the unfiltered view.
+        ' the header folder is taken from it, ConfigForm sets the columns, the defaults and
+        ' filter list then read the new data, and -1 shows the unfiltered view.
         GetGridSource()
         Me.MDtGrid = Me.GrdDatosPlantilla.DataSource
+        ' The output folder shown in the header comes from the first template line. With no
+        ' lines it is cleared.
+        If Me.MDtGrid IsNot Nothing AndAlso Me.MDtGrid.Rows.Count > 0 Then
+            Me.TxtRutaFichero.Text = Nz(Me.MDtGrid.Rows(0)("RutaFichero"), String.Empty)
+        Else
+            Me.TxtRutaFichero.Text = String.Empty
+        End If
         ConfigForm()
         LoadDefaultValues()
         LoadDtFiltros()
