@@ -70,6 +70,7 @@ Public Class MntoFicherosModeloInfo
                     If Length(frmSelecPrograma.AliasPrograma) > 0 Then Me.Grid.Value("Formulario") = frmSelecPrograma.AliasPrograma
                     If Length(frmSelecPrograma.Descripcion) > 0 Then Me.Grid.Value("Descripcion") = frmSelecPrograma.Descripcion
                 End If
+                frmSelecPrograma.Dispose()
 
         End Select
     End Sub
