@@ -788,8 +788,9 @@ Partial Class CIDetalleRPedProgEDI
         '
         'fwiQAcumRecibidaEDI
         '
-        Me.TryDataBinding(Me.fwiQAcumRecibidaEDI, New System.Windows.Forms.Binding("Value", Me, "QAcumuladaRetrasada", True))
+        Me.TryDataBinding(Me.fwiQAcumRecibidaEDI, New System.Windows.Forms.Binding("Value", Me, "QAcumRecibidaEDI", True))
         Me.fwiQAcumRecibidaEDI.DisabledBackColor = System.Drawing.Color.White
+        Me.fwiQAcumRecibidaEDI.Enabled = False
         Me.fwiQAcumRecibidaEDI.Location = New System.Drawing.Point(168, 120)
         Me.fwiQAcumRecibidaEDI.Name = "fwiQAcumRecibidaEDI"
         Me.fwiQAcumRecibidaEDI.Size = New System.Drawing.Size(109, 21)
