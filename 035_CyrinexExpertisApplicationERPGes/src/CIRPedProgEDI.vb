@@ -181,6 +181,7 @@ Partial Public Class CIRPedProgEDI
                                 frm = New frmErrores
                                 frm.Texto = CStr(mgrid.Value("Errores"))
                                 frm.ShowDialog()
+                                frm.Dispose()
                             End If
                     End Select
                 End If
