@@ -74,6 +74,7 @@ Friend Module General
             ' The backup folder is created up front so the later moves have a target.
             If Not Directory.Exists(DirectorioCopia) Then Directory.CreateDirectory(DirectorioCopia)
             info = New infoLecturaFicheros(Formato)
+            Try
             ' The header file is opened without an existence check, so it must exist or
             ' StreamReader throws. The other three files are optional.
             info.CabecerasEDI = New StreamReader(Path.ChangeExtension(Path.Combine(Trim(DirectorioFichero), txtCabecera), extension), System.Text.Encoding.Default)
@@ -109,6 +110,12 @@ Friend Module General
                 If Not IsNothing(info.CabecerasObservaciones) Then info.CabecerasObservaciones.Close()
                 If Not IsNothing(info.LineasObservaciones) Then info.LineasObservaciones.Close()
             End If
+            Finally
+                If Not IsNothing(info.CabecerasEDI) Then info.CabecerasEDI.Close()
+                If Not IsNothing(info.LineasEDI) Then info.LineasEDI.Close()
+                If Not IsNothing(info.CabecerasObservaciones) Then info.CabecerasObservaciones.Close()
+                If Not IsNothing(info.LineasObservaciones) Then info.LineasObservaciones.Close()
+            End Try
         End If
         Return False
     End Function
