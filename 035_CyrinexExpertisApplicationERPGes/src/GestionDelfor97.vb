@@ -381,6 +381,7 @@ Public Class GestionDelfor97
             dtPVL = PedidoVentaLin.AddNew
 
             FileOpen(intFile, DirectorioFichero, OpenMode.Binary, OpenAccess.Read)
+            Try
 
             ' Each record is a 5-character segment tag, then the fixed-width body read by its
             ' handler, then a 2-character separator. The tag buffer is pre-filled with 5 spaces
@@ -458,7 +459,9 @@ Public Class GestionDelfor97
                 FileGet(intFile, strSalto)
             End While
 
-            FileClose(intFile)
+            Finally
+                FileClose(intFile)
+            End Try
 
             ' The file is archived only when reading finished without error, or when the user
             ' agrees to continue. Otherwise it stays where it is. Leer still returns False after
@@ -494,10 +497,11 @@ Public Class GestionDelfor97
     ''' <summary>
     ''' Turns yyyymmdd into dd/mm/yyyy, e.g. "20030525" becomes "25/05/2003". With fewer than 6
     ''' characters it returns Nothing, which callers treat as length 0, leaving the date unchanged.
+    ''' With fewer than 8 characters it returns Nothing as well.
     ''' </summary>
     Private Function Date2000(ByVal strDate As String) As String
         'Ej. 20030525
-        If strDate.Length >= 6 Then
+        If strDate.Length >= 8 Then
             Date2000 = strDate.Substring(6, 2) & "/" & strDate.Substring(4, 2) & "/" & strDate.Substring(0, 4)
         End If
     End Function
@@ -789,7 +793,7 @@ Public Class GestionDelfor97
                 Linea.numero_pedido = lngIDPedido
                 ' This quantity stays in Linea and is used by every schedule line until the next
                 ' 113/99 quantity.
-                If Len(QTY01.D02_CANTIDAD) > 0 Then Linea.cantidad_pedida = CDbl(QTY01.D02_CANTIDAD)
+                If Len(Trim(QTY01.D02_CANTIDAD)) > 0 Then Linea.cantidad_pedida = CDbl(Trim(QTY01.D02_CANTIDAD))
 
             Case Else
                 WriteEDIError("Calificador de segmento desconocido: " & strCalificador, "QTY01", String.Empty, "Determinar si es un calificador erróneo o si se debe incluir el procesamiento de este calificador en la interpretación de mensajes")
