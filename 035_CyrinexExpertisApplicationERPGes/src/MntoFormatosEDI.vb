@@ -57,13 +57,13 @@ Public Class MntoFormatosEDI
                         Case "DirectorioFichero"
                             Dim Result As Integer
 
+                            If Length(GridFormatoLineas.GetValue("DirectorioFichero")) > 0 Then
+                                OpenDialog.InitialDirectory = GridFormatoLineas.GetValue("DirectorioFichero")
+                            End If
+
                             Result = OpenDialog.ShowDialog()
 
                             If Result = Windows.Forms.DialogResult.OK Then
-
-                                If Length(GridFormatoLineas.GetValue("DirectorioFichero")) > 0 Then
-                                    OpenDialog.InitialDirectory = GridFormatoLineas.GetValue("DirectorioFichero")
-                                End If
 
                                 If Length(OpenDialog.FileName) > 0 Then
                                     GridFormatoLineas.SetValue("DirectorioFichero", OpenDialog.FileName)
