@@ -142,7 +142,7 @@ Public Class MntoPrintAVEDI
                                             Case Business.BusinessEnum.enumFichDelimFila.CRLF
                                                 stwFich.Write(Dr("Linea") & vbCrLf)
                                             Case Business.BusinessEnum.enumFichDelimFila.CR
-                                                stwFich.Write(Dr("Linea") & vbCrLf)
+                                                stwFich.Write(Dr("Linea") & ControlChars.Cr)
                                             Case Business.BusinessEnum.enumFichDelimFila.LF
                                                 stwFich.Write(Dr("Linea") & ControlChars.Lf)
                                             Case Business.BusinessEnum.enumFichDelimFila.PuntoComa
