@@ -187,7 +187,7 @@ Public Class CIFactElect
                             ' entries.
                             ReDim Preserve infoMail.Mails(IndiceMail)
                             infoMail.Mails(IndiceMail) = New EmailInfo
-                            infoMail.Mails(IndiceMail).Email = r("DirecElec")
+                            infoMail.Mails(IndiceMail).Email = Nz(r("DirecElec"), String.Empty)
 
                             If Length(FormMail.Asunto) > 0 Then
                                 infoMail.Mails(IndiceMail).Asunto = FormMail.Asunto
@@ -303,7 +303,7 @@ Public Class CIFactElect
                         For Each r As DataRow In Rows
                             ReDim Preserve infoMail.Mails(IndiceMail)
                             infoMail.Mails(IndiceMail) = New EmailInfo
-                            infoMail.Mails(IndiceMail).Email = r("DirecElec")
+                            infoMail.Mails(IndiceMail).Email = Nz(r("DirecElec"), String.Empty)
 
                             If Length(FormMail.Asunto) > 0 Then
                                 infoMail.Mails(IndiceMail).Asunto = FormMail.Asunto
