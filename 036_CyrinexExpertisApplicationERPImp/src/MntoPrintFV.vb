@@ -213,15 +213,20 @@ Public Class MntoPrintFV
                 Dim DcmMaestroDoc As DcmMaestroDocumento
                 Dim dtDocumentosEliminar As DataTable
 
-                ' Only rows with a PDF path are processed here. Rows that have only an XML path
-                ' are not touched by this loop.
-                drDel = dtCheck.Select("NOT DirecFacturaPDF IS NULL")
+                ' Rows with a PDF path, an XML path or both are processed here.
+                drDel = dtCheck.Select("NOT DirecFacturaPDF IS NULL OR NOT DirecFacturaXML IS NULL")
                 For Each dr In drDel
-                    strPathFile = dr("DirecFacturaPDF")
                     ' File.Delete does not throw when the file is already gone, but it throws on
                     ' an invalid path. An exception ends the loop with the earlier rows already
                     ' cleared.
-                    File.Delete(strPathFile)
+                    If [Global].Length(dr("DirecFacturaPDF")) > 0 Then
+                        strPathFile = dr("DirecFacturaPDF")
+                        File.Delete(strPathFile)
+                    End If
+                    If [Global].Length(dr("DirecFacturaXML")) > 0 Then
+                        strPathFile = dr("DirecFacturaXML")
+                        File.Delete(strPathFile)
+                    End If
                     fil = New Filter
 
                     fil.Add("Entidad", FilterOperator.Equal, "FacturaVentaCabecera")
@@ -240,6 +245,7 @@ Public Class MntoPrintFV
                     End If
                     ' Runs once per invoice, after its file and document entries are removed.
                     ExpertisApp.ExecuteTask(New Task(Of Integer)(AddressOf FacturaVentaCabecera.QuitarFacturaElectronica), dr("IDFactura"))
+                    If [Global].Length(dr("DirecFacturaXML")) > 0 Then ExpertisApp.ExecuteTask(New Task(Of Integer)(AddressOf FacturaVentaCabecera.QuitarFacturaElectronicaXML), dr("IDFactura"))
                 Next
                 ExpertisApp.GenerateMessage("Proceso Completado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.UnCheckAllRecords()
