@@ -12,13 +12,13 @@ Public Class CIAnalisisInmovilizado
     Public BlnStartForm As Boolean = True
 
     Private Sub LoadForm()
-        ' The three filter panels share the same frame, and only this one starts docked to fill
+        ' The three filter panels share the same frame, and all are docked to fill
         ' it. Tab changes later only swap z-order, so the panel in front is the one shown.
         Me.PnlFiltrosValorAmort.Dock = DockStyle.Fill
         Me.PnlFiltrosValorAmort.BringToFront()
-        Me.PnlFiltrosValorElem.Dock = DockStyle.None
+        Me.PnlFiltrosValorElem.Dock = DockStyle.Fill
         Me.PnlFiltrosValorElem.SendToBack()
-        Me.PnlFiltrosDesvAmort.Dock = DockStyle.None
+        Me.PnlFiltrosDesvAmort.Dock = DockStyle.Fill
         Me.PnlFiltrosDesvAmort.SendToBack()
 
         Me.CmbDiferencia.DataSource = Engine.UI.EnumData.EnumView("enumBoolean")
