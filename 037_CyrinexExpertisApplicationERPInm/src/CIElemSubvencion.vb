@@ -29,21 +29,21 @@ Public Class CIElemSubvencion
         ' The left column of controls filters the grant fields: FechaSubvencion and the Subvencion
         ' values.
         e.Filter.Add("IDSubvencion", Engine.FilterOperator.Equal, Me.AdvIDSubvencion.Text, Engine.FilterType.String)
-        e.Filter.Add("FechaSubvencion", Engine.FilterOperator.GreaterThan, Me.ClbFechaAltaSubDesde.Value, Engine.FilterType.DateTime)
-        e.Filter.Add("FechaSubvencion", Engine.FilterOperator.LessThan, Me.ClbFechaAltaSubHasta.Value, Engine.FilterType.DateTime)
-        e.Filter.Add("ValorAmortizadoSubvencion", Engine.FilterOperator.GreaterThan, Me.TxtValorAmortizadoElementoSubDesde.Text, Engine.FilterType.Numeric)
-        e.Filter.Add("ValorAmortizadoSubvencion", Engine.FilterOperator.LessThan, Me.TxtValorAmortizadoElementoSubHasta.Text, Engine.FilterType.Numeric)
-        e.Filter.Add("ValorNetoSubvencion", Engine.FilterOperator.GreaterThan, Me.TxtValorNetoContableElementoSubDesde.Text, Engine.FilterType.Numeric)
-        e.Filter.Add("ValorNetoSubvencion", Engine.FilterOperator.LessThan, Me.TxtValorNetoContableElementoSubHasta.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("FechaSubvencion", Engine.FilterOperator.GreaterThanOrEqual, Me.ClbFechaAltaSubDesde.Value, Engine.FilterType.DateTime)
+        e.Filter.Add("FechaSubvencion", Engine.FilterOperator.LessThanOrEqual, Me.ClbFechaAltaSubHasta.Value, Engine.FilterType.DateTime)
+        e.Filter.Add("ValorAmortizadoSubvencion", Engine.FilterOperator.GreaterThanOrEqual, Me.TxtValorAmortizadoElementoSubDesde.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("ValorAmortizadoSubvencion", Engine.FilterOperator.LessThanOrEqual, Me.TxtValorAmortizadoElementoSubHasta.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("ValorNetoSubvencion", Engine.FilterOperator.GreaterThanOrEqual, Me.TxtValorNetoContableElementoSubDesde.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("ValorNetoSubvencion", Engine.FilterOperator.LessThanOrEqual, Me.TxtValorNetoContableElementoSubHasta.Text, Engine.FilterType.Numeric)
 
         e.Filter.Add("IDElemento", Engine.FilterOperator.Equal, Me.AdvIDElemento.Text, Engine.FilterType.String)
         ' The asset's date range is applied to FechaCompra.
-        e.Filter.Add("FechaCompra", Engine.FilterOperator.GreaterThan, Me.ClbFechaAltaDesde.Value, Engine.FilterType.DateTime)
-        e.Filter.Add("FechaCompra", Engine.FilterOperator.LessThan, Me.ClbFechaAltaHasta.Value, Engine.FilterType.DateTime)
-        e.Filter.Add("ValorAmortizadoElementoA", Engine.FilterOperator.GreaterThan, Me.TxtValorAmortizadoElementoDesde.Text, Engine.FilterType.Numeric)
-        e.Filter.Add("ValorAmortizadoElementoA", Engine.FilterOperator.LessThan, Me.TxtValorAmortizadoElementoHasta.Text, Engine.FilterType.Numeric)
-        e.Filter.Add("ValorNetoContableElementoA", Engine.FilterOperator.GreaterThan, Me.TxtValorNetoContableElementoDesde.Text, Engine.FilterType.Numeric)
-        e.Filter.Add("ValorNetoContableElementoA", Engine.FilterOperator.LessThan, Me.TxtValorNetoContableElementoHasta.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("FechaCompra", Engine.FilterOperator.GreaterThanOrEqual, Me.ClbFechaAltaDesde.Value, Engine.FilterType.DateTime)
+        e.Filter.Add("FechaCompra", Engine.FilterOperator.LessThanOrEqual, Me.ClbFechaAltaHasta.Value, Engine.FilterType.DateTime)
+        e.Filter.Add("ValorAmortizadoElementoA", Engine.FilterOperator.GreaterThanOrEqual, Me.TxtValorAmortizadoElementoDesde.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("ValorAmortizadoElementoA", Engine.FilterOperator.LessThanOrEqual, Me.TxtValorAmortizadoElementoHasta.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("ValorNetoContableElementoA", Engine.FilterOperator.GreaterThanOrEqual, Me.TxtValorNetoContableElementoDesde.Text, Engine.FilterType.Numeric)
+        e.Filter.Add("ValorNetoContableElementoA", Engine.FilterOperator.LessThanOrEqual, Me.TxtValorNetoContableElementoHasta.Text, Engine.FilterType.Numeric)
     End Sub
 #End Region
 
