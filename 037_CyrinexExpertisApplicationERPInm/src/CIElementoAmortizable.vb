@@ -20,8 +20,8 @@ Public Class CIElementoAmortizable
                 Me.CmbEstado.Value = "VG"
                 CType(Me.CmbEstado, Control).Text = CStr(dv(0).Item("DescEstado"))
             End If
+            dv.RowFilter = String.Empty
         End If
-        dv.RowFilter = String.Empty
     End Sub
 
 
@@ -60,10 +60,12 @@ Public Class CIElementoAmortizable
         Dim dv As DataView = CType(Me.CmbEstado.DataSource, DataView)
         If Not dv Is Nothing AndAlso dv.Count > 0 Then
             dv.RowFilter = "IDEstado='VG'"
-            Me.CmbEstado.Value = "VG"
-            CType(Me.CmbEstado, Control).Text = CStr(dv(0).Item("DescEstado"))
+            If dv.Count > 0 Then
+                Me.CmbEstado.Value = "VG"
+                CType(Me.CmbEstado, Control).Text = CStr(dv(0).Item("DescEstado"))
+            End If
+            dv.RowFilter = String.Empty
         End If
-        dv.RowFilter = String.Empty
     End Sub
 
     Private Sub CIElementoAmortizable_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
