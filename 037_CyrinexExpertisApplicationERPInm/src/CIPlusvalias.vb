@@ -87,7 +87,8 @@ Public Class CIPlusvalias
 
             ' The posting date must fall within the fiscal year's FechaDesde to FechaHasta, both
             ' ends included. Otherwise a message is shown and no simulation opens.
-            If ValidarFechaPropuestaEnEjercicio(Me.AdvEjContable.Text, CDate(Me.ClbFechaPropuesta.Value)) Then
+            dtFecha = CDate(Me.ClbFechaPropuesta.Value)
+            If ValidarFechaPropuestaEnEjercicio(Me.AdvEjContable.Text, dtFecha) Then
                 dtsSimulacionContableInfoPlusvalia = New DataSImulacionContableInfoPlusvalia
                 dtsSimulacionContableInfoPlusvalia.IDEjercicio = Me.AdvEjContable.Text
                 dtsSimulacionContableInfoPlusvalia.Caption = "Simulación Contable - ELEMENTOS PLUSVALIAS -"
