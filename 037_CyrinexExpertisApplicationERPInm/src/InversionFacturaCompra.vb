@@ -138,7 +138,7 @@ Partial Public Class InversionFacturaCompra
                                 hshParam("IDEnlace" & intIndex) = DrElemento("IDElementoOrigen")
                                 intIndex += 1
                                 ' Values are joined with commas, e.g. "A", then "A,B" after a
-                                ' second element.
+                                ' second element; the simulation takes the first year and date.
                                 StrEjercicioBaja &= IIf(StrEjercicioBaja <> "", ",", "") & DrElemento("IDEjercicioBaja")
                                 strFechaBaja &= IIf(strFechaBaja <> "", ",", "") & DrElemento("FechaBaja")
                             End If
@@ -164,13 +164,13 @@ Partial Public Class InversionFacturaCompra
                 Dim Info As New DataSimulacionContableInfoBajaElemento("", "")
                 Info.GuidSimulacion = idContabilidadTemp
                 If Length(StrEjercicioBaja) > 0 Then
-                    Info.IDEjercicio = StrEjercicioBaja
+                    Info.IDEjercicio = StrEjercicioBaja.Split(","c)(0)
                 Else
                     Info.IDEjercicio = idEjercicio
                 End If
                 ' Date.MinValue is treated like no date, so today's date is used.
-                If Length(strFechaBaja) > 0 AndAlso CDate(strFechaBaja) <> Date.MinValue Then
-                    Info.FechaApunte = CDate(strFechaBaja)
+                If Length(strFechaBaja) > 0 AndAlso CDate(strFechaBaja.Split(","c)(0)) <> Date.MinValue Then
+                    Info.FechaApunte = CDate(strFechaBaja.Split(","c)(0))
                 Else
                     Info.FechaApunte = Date.Today
                 End If
