@@ -184,20 +184,25 @@ Partial Public Class MntoElemAmortizables
                     .AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
                     .AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
                     .AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
+                    .Columns("IdCentroGestion").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Automatic
                     .Columns("IdOperario").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Automatic
                 End With
                 With Me.GridAnalitica
                     .AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
+                    .Columns("IdCentroGestion").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Automatic
+                    .Columns("IdCentroCoste").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Automatic
                     .AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
                     .AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
                 End With
                 With Me.GridElementosElementos
                     .AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
+                    .Columns("IdElemento").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Automatic
                     .AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
                     .AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
                 End With
                 With Me.GridElementosSubvenciones
                     .AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
+                    .Columns("IdSubvencion").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Automatic
                     .AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
                     .AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
                 End With
@@ -297,7 +302,7 @@ Partial Public Class MntoElemAmortizables
     'Abre el formulario de cambio de condiciones y recalcula las dotaciones afectadas
     Protected Overridable Sub CambioCondiciones()
         Dim blnContable, blnFiscal, blnTecnica As Boolean
-        Dim frm As New frmCambios
+        Using frm As New frmCambios
         frm.Datos = Me.CurrentRow
         ' The last depreciation date is the end date when one is set, otherwise the start
         ' date.
@@ -342,6 +347,7 @@ Partial Public Class MntoElemAmortizables
             ' When nothing relevant changed, the instalments already shown are kept.
             If blnContable Or blnTecnica Or blnFiscal Then CalcularDotaciones(blnContable, blnTecnica, blnFiscal)
         End If
+        End Using
     End Sub
 
     'Propone como porcentaje por defecto lo que falta hasta el 100% en la distribución analítica
