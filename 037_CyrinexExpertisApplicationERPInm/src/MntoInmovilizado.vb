@@ -63,6 +63,8 @@ Public Class MntoInmovilizado
                 End If
             End If
 
+            frmCambio.Dispose()
+
         End If
 
     End Sub
