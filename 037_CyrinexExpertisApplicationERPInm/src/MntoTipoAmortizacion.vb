@@ -64,7 +64,7 @@ Public Class MntoTipoAmortizacion
             ' total at or under 100 adds 12 months. The year that crosses 100 adds only the months
             ' for the remaining share, and the loop stops there.
             For Each rw As DataRow In dt.Rows
-                If rw.RowState <> DataRowState.Deleted Then
+                If rw.RowState <> DataRowState.Deleted AndAlso Length(rw("PorcentajeAmortizar")) > 0 Then
                     porcentaje += rw("PorcentajeAmortizar")
                     If porcentaje > 100 Then
                         porcentaje -= rw("PorcentajeAmortizar")
@@ -132,7 +132,7 @@ Public Class MntoTipoAmortizacion
         Dim dt As DataTable = DirectCast(GridPorcentajes.DataSource, DataTable)
         Dim rw As DataRow
         For Each rw In dt.Rows
-            If rw.RowState <> DataRowState.Deleted Then
+            If rw.RowState <> DataRowState.Deleted AndAlso Length(rw("NAño")) > 0 Then
                 ' Select skips deleted rows, so a year that is still present more than once
                 ' returns more than one row.
                 Dim abc() As DataRow = dt.Select("NAño=" & rw("NAño"))
