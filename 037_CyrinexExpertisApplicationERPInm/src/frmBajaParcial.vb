@@ -108,7 +108,7 @@ Partial Public Class frmBajaParcial
             Return False
         End If
 
-        If [Global].Length(ClbFechaUltAmortizacion.Value) = 0 Then
+        If [Global].Length(MDataBajaParcial.FilaActual("FechaUltimaContabilizacion")) = 0 Then
             ExpertisApp.GenerateMessage("Antes de dar de baja, se debe amortizar el elemento", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         Else
@@ -192,8 +192,8 @@ Partial Public Class frmBajaParcial
     End Sub
 
     Private Sub ClbFechaBaja_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClbFechaBaja.Validated
-        ' With no last amortization date, the write-off date is copied into it, so the
-        ' amortization check in VerificarDatos will not reject it.
+        ' With no last amortization date, the write-off date is copied into it; the
+        ' amortization check in VerificarDatos reads the stored row value instead.
         If [Global].Length(ClbFechaUltAmortizacion.Value) = 0 Then
             ClbFechaUltAmortizacion.Value = ClbFechaBaja.Value
         End If
