@@ -157,6 +157,7 @@ Public Class frmCambios
         DrDatos("IDCodigoAmortizacionFiscal") = Me.CmbTipoAmortFiscal.Value
 
         DrDatos("FechaUltimaRevalorizacion") = Me.ClbFechaReval.Value
+        DteFechaReval = CDate(Me.ClbFechaReval.Value)
 
         DrDatos("PorMeses") = ChkPorMeses.Checked
 
