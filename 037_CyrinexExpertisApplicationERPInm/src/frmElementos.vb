@@ -101,6 +101,8 @@ Partial Public Class frmElementos
         Dim dtRow As DataRow
         Dim strMensaje As String
 
+        MBlnPasoAMat = False
+
         dtGridElementos = GridElementos.DataSource
 
         If Not dtGridElementos Is Nothing AndAlso dtGridElementos.Rows.Count > 0 Then
@@ -293,10 +295,11 @@ Partial Public Class frmElementos
     End Sub
 
     Protected Overridable Sub BtnNuevoInmovilizado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuevoInmovilizado.Click
-        Dim newInmovilizado As New frmNuevoInmovilizado()
-        If newInmovilizado.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Me.GridElementos.SetValue("IDInmovilizado", newInmovilizado.IDInmovilizadoNuevo)
-        End If
+        Using newInmovilizado As New frmNuevoInmovilizado()
+            If newInmovilizado.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Me.GridElementos.SetValue("IDInmovilizado", newInmovilizado.IDInmovilizadoNuevo)
+            End If
+        End Using
     End Sub
 
     Protected Overridable Sub BtnAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
