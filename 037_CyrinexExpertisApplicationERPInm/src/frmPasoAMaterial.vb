@@ -215,7 +215,7 @@ Public Class frmPasoAMaterial
         If Length(Me.fwiIdInmovilizadoNuevo.Value) > 0 Then
             oInmov = New Cyrinex.Expertis.Business.Negocio.Inmovilizado()
             dt = oInmov.Filter(New FilterItem("IDInmovilizado", FilterOperator.Equal, Me.fwiIdInmovilizadoNuevo.Value), Nothing, Nothing)
-            If Not dt Is Nothing AndAlso Not dt.Rows(0).Item("FechaInmovilizado") Is DBNull.Value Then
+            If Not dt Is Nothing AndAlso dt.Rows.Count > 0 AndAlso Not dt.Rows(0).Item("FechaInmovilizado") Is DBNull.Value Then
                 Dim dtFech As Date = CDate(dt.Rows(0).Item("FechaInmovilizado"))
                 If ExpertisApp.GenerateMessage("¿Desea actualizar la fecha de compra con la fecha del inmovilizado.?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     Me.fwiFechaCompraNuevo.Value = dtFech
@@ -226,7 +226,7 @@ Public Class frmPasoAMaterial
 
     ''' <summary>
     ''' Choosing a group fills the amortisation type from the group's IdTipoAmortiz, unless that
-    ''' column is empty. If the lookup returns Nothing, the group is cleared. An empty selection
+    ''' column is empty. If the lookup finds no group, the group is cleared. An empty selection
     ''' does nothing.
     ''' </summary>
     Private Sub fwiIdGrupoAmortNuevo_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles fwiIdGrupoAmortNuevo.SelectionChanged
@@ -235,7 +235,7 @@ Public Class frmPasoAMaterial
         If Length((Me.fwiIdGrupoAmortNuevo.Value & String.Empty)) <> 0 Then
             oGrupo = New GrupoAmortizacion
             dt = oGrupo.Filter(New FilterItem("IDGrupoAmortiz", FilterOperator.Equal, Me.fwiIdGrupoAmortNuevo.Value), Nothing, Nothing)
-            If Not IsNothing(dt) Then
+            If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
                 If Length(dt.Rows(0).Item("IdTipoAmortiz") & String.Empty) > 0 Then fwiIdTipoAmortNuevo.Text = dt.Rows(0).Item("IdTipoAmortiz")
             Else
                 ExpertisApp.GenerateMessage("El Grupo Amortizacion no existe.", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
@@ -280,7 +280,7 @@ Public Class frmPasoAMaterial
         mdtNew.Rows(0).Item("IDCodigoAmortizacionTecnica") = Me.fwiIdTipoAmortNuevo.Text
         mdtNew.Rows(0).Item("IDCodigoAmortizacionFiscal") = Me.fwiIdTipoAmortNuevo.Text
         dtFNew = tipoAmort.Filter(New FilterItem("IDTipoAmortizacion", FilterOperator.Equal, Me.fwiIdTipoAmortNuevo.Text, FilterType.String), Nothing, Nothing)
-        If Not IsNothing(dtFNew) Then
+        If Not IsNothing(dtFNew) AndAlso dtFNew.Rows.Count > 0 Then
             ' Nz makes a null flag in the type header store False.
             mdtNew.Rows(0).Item("AmortizacionDegresiva") = Nz(dtFNew.Rows(0).Item("AmortizacionDegresiva"), False)
         End If
