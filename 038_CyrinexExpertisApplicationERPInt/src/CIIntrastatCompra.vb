@@ -104,6 +104,7 @@ Public Class CIIntrastatCompra
             If Me.fwiFechaMayor.Value > Me.fwiFechaMenor.Value Then
                 e.Cancel = True
                 ExpertisApp.GenerateMessage("La Fecha Hasta no puede ser más pequeña que la Fecha Desde.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
             End If
         End If
 
