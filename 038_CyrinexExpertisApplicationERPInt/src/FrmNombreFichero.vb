@@ -38,9 +38,9 @@ Public Class FrmNombreFichero
             Dim infofich As New FileInfo(StrRutaFichero & Me.TxtNomFichero.Text)
             StrNomFichero = Me.TxtNomFichero.Text
 
-            If Length(infofich.Extension) > 0 Then
-                ' Cuts at the first dot, so "a.b.txt" becomes "a".
-                StrNomFichero = StrNomFichero.Substring(0, StrNomFichero.IndexOf("."))
+            If Length(infofich.Extension) > 0 AndAlso StrNomFichero.LastIndexOf(".") > 0 Then
+                ' Cuts at the last dot, so "a.b.txt" becomes "a.b".
+                StrNomFichero = StrNomFichero.Substring(0, StrNomFichero.LastIndexOf("."))
             End If
             ' The check uses the name without its extension, so an existing "decl.txt" does not
             ' block "decl".
