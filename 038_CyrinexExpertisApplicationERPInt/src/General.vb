@@ -110,10 +110,10 @@ Public Class General
     ''' <param name="StDatos">Estructura de Datos del Fichero</param>
     ''' <returns>Un mensaje vacio si no ocurrió error o el mensaje de error</returns>
     Public Shared Function CrearFichero(ByVal StDatos As EstDatosFichero) As String
+        Dim fichwriter As System.IO.StreamWriter = Nothing
         Try
             ' The writer uses ASCII encoding, so any non-ASCII character in a row, such as an
             ' accented letter, is written as "?".
-            Dim fichwriter As System.IO.StreamWriter
             ' The path is folder, "\", name, "-", year, "-", number, with no extension. For
             ' example, folder C:\Out, name F, year Y and number N give C:\Out\F-Y-N. It must match
             ' the path checked in ComprobarExistenciaFichero, or the overwrite prompt looks at a
@@ -138,7 +138,7 @@ Public Class General
                 Select Case StDatos.DataDelim.IDDelFila
                     Case enumFichDelimFila.slash : fichwriter.Write(Linea("Linea") & "/") ' Slash
                     Case enumFichDelimFila.CRLF : fichwriter.Write(Linea("Linea") & vbCrLf)
-                    Case enumFichDelimFila.CR : fichwriter.Write(Linea("Linea") & vbCrLf) ' Retorno de Carro
+                    Case enumFichDelimFila.CR : fichwriter.Write(Linea("Linea") & vbCr) ' Retorno de Carro
                     Case enumFichDelimFila.NL : fichwriter.Write(Linea("Linea") & vbLf) ' Nueva Linea
                     Case enumFichDelimFila.punto_coma : fichwriter.Write(Linea("Linea") & ";")
                     Case enumFichDelimFila.tab : fichwriter.Write(Linea("Linea") & vbTab)
@@ -152,6 +152,7 @@ Public Class General
         Catch ex As Exception
             ' Errors come back as text instead of being thrown. An empty string means success, and
             ' CrearFicheroFich relies on that.
+            If fichwriter IsNot Nothing Then fichwriter.Close()
             Return ex.Message
         End Try
     End Function
