@@ -424,6 +424,7 @@ Public Class CIContaMovtos
 
         Case enumContabilizadoTodos.NoContabilizadosNormativaNIIF
           fContabilzado.UnionOperator = FilterUnionOperator.And
+          fContabilizado_NIIF.UnionOperator = FilterUnionOperator.Or
           fContabilizado_NIIF.Add(New IsNullFilterItem("QPdteContabilizarNIIF", True))
           fContabilizado_NIIF.Add(New NumberFilterItem("QPdteContabilizarNIIF", FilterOperator.Equal, 0))
           fContabilzado.Add(fContabilizado_NIIF)
