@@ -76,6 +76,7 @@ Partial Public Class CIIVACompra
             End If
             Me.ExecuteQuery.InvokeOnClick()
         End If
+        frm.Dispose()
     End Sub
 
 
@@ -554,15 +555,14 @@ Partial Public Class CIIVACompra
 
             End If
 
-            ' frmInforme is disposed here on the normal path only. An exception skips this line.
-            frm.Dispose()
+            ' frmInforme is disposed in the Finally block, on every path.
 
         Catch ex As Exception
             'Acciones para liberar el guid si se produce un error.
             DesmarcarRegistro(miGuid)
             MessageBox.Show(ex.Message)
         Finally
-
+            If Not frm Is Nothing Then frm.Dispose()
         End Try
 
     End Sub
