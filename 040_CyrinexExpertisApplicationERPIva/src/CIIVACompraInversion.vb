@@ -206,6 +206,7 @@ Public Class CIIVACompraInversion
             Dim Dialogo As New frmInforme
             Dim Resultado As DialogResult
             Dim Informe As Report
+            Try
 
             Dialogo.Lineas = True
             Dialogo.Intracom = False
@@ -239,7 +240,9 @@ Public Class CIIVACompraInversion
                 Informe.Filter.Add(fil)
                 ExpertisApp.OpenReport(Informe)
             End If
-            Dialogo.Dispose()
+            Finally
+                Dialogo.Dispose()
+            End Try
 
         Catch ex As Exception
             ' Any failure in the dialog or the report is shown as a message and not raised.
