@@ -111,6 +111,7 @@ Public Class frmRenumNIVA
                     IsNumeric(Me.cboNDecl.Value) AndAlso IsNumeric(Me.txtPrimerNum.Text) Then
                     'Debemos renumerar las facturas
                     Me.Cursor = Cursors.WaitCursor
+                    Try
                     Dim fcc As New FacturaCompraCabecera
                     ' Checked order-by-date option means date then number; unchecked means number
                     ' only.
@@ -118,7 +119,9 @@ Public Class frmRenumNIVA
                                 CInt(Me.txtPrimerNum.Text), CStr(Me.cboContadorFact.Value))
                     Me.DialogResult = System.Windows.Forms.DialogResult.OK
                     Me.Close()
+                    Finally
                     Me.Cursor = Cursors.Default
+                    End Try
                 Else
                     GenerateMessage("Los campos Año Declaración, Num. Declaración y Primer Nº de IVA " & _
                                                         "a renumerar deben ser numéricos.", MessageBoxButtons.OK, MessageBoxIcon.Information)
