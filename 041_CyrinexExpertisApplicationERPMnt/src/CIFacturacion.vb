@@ -31,7 +31,7 @@ Public Class CIFacturacion
         Dim IDCentro As New CentroEntidad
         Dim usuarioCentro As New UsuarioCentroGestion.UsuarioCentroGestionInfo
 
-        ExecuteTask(Of UsuarioCentroGestion.UsuarioCentroGestionInfo, UsuarioCentroGestion.UsuarioCentroGestionInfo)(AddressOf UsuarioCentroGestion.ObtenerUsuarioCentroGestion, usuarioCentro)
+        usuarioCentro = ExecuteTask(Of UsuarioCentroGestion.UsuarioCentroGestionInfo, UsuarioCentroGestion.UsuarioCentroGestionInfo)(AddressOf UsuarioCentroGestion.ObtenerUsuarioCentroGestion, usuarioCentro)
 
 
         IDCentro.CentroGestion = usuarioCentro.IDCentroGestion
