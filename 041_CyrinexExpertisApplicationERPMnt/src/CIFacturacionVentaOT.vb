@@ -156,9 +156,9 @@ Public Class CIFacturacionVentaOT
 
     Private Sub CIFacturacionVentaOT_QueryExecuting(ByVal sender As System.Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
         e.Filter.Add("IDCliente", FilterOperator.Equal, AdvIDCliente.Value, FilterType.String)
-        e.Filter.Add("IDOT", FilterOperator.MoreThan, AdvIDOTDesde.Value, FilterType.Numeric)
+        e.Filter.Add("IDOT", FilterOperator.MoreOrEqual, AdvIDOTDesde.Value, FilterType.Numeric)
         e.Filter.Add("IDOT", FilterOperator.LessOrEqual, AdvIDOTHasta.Value, FilterType.Numeric)
-        e.Filter.Add("Fecha", FilterOperator.MoreThan, cbxFechaDesde.Value, FilterType.Date)
+        e.Filter.Add("Fecha", FilterOperator.MoreOrEqual, cbxFechaDesde.Value, FilterType.Date)
         e.Filter.Add("Fecha", FilterOperator.LessOrEqual, cbxFechaHasta.Value, FilterType.Date)
         e.Filter.Add("ImporteA", FilterOperator.MoreThan, nbxImporte.Value, FilterType.Numeric)
         Dim dt As DataTable = ExpertisApp.ExecuteTask(Of Filter, DataTable)(AddressOf ProcesoFacturacionVenta.GetDatosFacturacionOT, e.Filter.InnerFilter)
