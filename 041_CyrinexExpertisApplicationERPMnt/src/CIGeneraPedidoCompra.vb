@@ -106,6 +106,7 @@ Public Class CIGeneraPedidoCompra
                 For Each ldtrMarcado As DataRow In dtMarcados.Rows
                     ' Each source line is identified by IDMntoOTPrev and carries the quantity the
                     ' user chose to request.
+                    If ldtrMarcado.IsNull("CantidadMarca1") Then Continue For
                     Dim lodtOrigenCompras As New DataOrigenCompras(CType(ldtrMarcado("IDMntoOTPrev"), Integer), CType(ldtrMarcado("CantidadMarca1"), Double))
                     ReDim Preserve ldtrsOrigenCompras(ldtrsOrigenCompras.Length)
                     ldtrsOrigenCompras(ldtrsOrigenCompras.Length - 1) = lodtOrigenCompras
