@@ -64,8 +64,8 @@ Public Class CIOTControlMaterial
             ' Only checked lines whose stock state is pending or empty go to the stock update.
             ' Checked lines in any other state are silently skipped.
             dvLineas = (From linea As DataRow In dtLineas _
-                        Where (linea.Item("EstadoStock") = enumavlEstadoStock.Pendiente _
-                         Or linea.Item("EstadoStock") Is DBNull.Value)).ToList
+                        Where (linea.Item("EstadoStock") Is DBNull.Value _
+                         OrElse linea.Item("EstadoStock") = enumavlEstadoStock.Pendiente)).ToList
 
             ' If no checked line qualifies, the checks are cleared and the query re-run, so the
             ' grid shows current stock states.
@@ -83,6 +83,7 @@ Public Class CIOTControlMaterial
 
 
                 Dim DatosActualizarStock As New Business.Mnto.ProcesoOT.DatosActualizarStock
+                Dim lstResultados As New List(Of StockUpdateData)
 
                 ' ActualizarStocks runs once per line, each in its own task call. The same
                 ' DatosActualizarStock object is reused, so both fields must be set before every
@@ -96,13 +97,14 @@ Public Class CIOTControlMaterial
                     RetrieveData()
 
 
-                    lngScriptErr.DataSource = StockUpdateData
+                    If Not StockUpdateData Is Nothing Then lstResultados.AddRange(StockUpdateData)
+                    lngScriptErr.DataSource = lstResultados.ToArray
 
                 Next
 
-                ' The refresh and the results dialog depend only on the value returned by the last
-                ' call. If it is Nothing or empty, the checks stay set and no dialog opens.
-                If Not StockUpdateData Is Nothing AndAlso StockUpdateData.Count > 0 Then
+                ' The refresh and the results dialog depend on the results gathered from all
+                ' calls. If there are none, the checks stay set and no dialog opens.
+                If lstResultados.Count > 0 Then
                     dtLineas.AcceptChanges()
                     UnCheckAllRecords()
                     ExecuteQuery.InvokeOnClick()
