@@ -38,9 +38,14 @@ Public Class CIPlanAnualPreventivo
 
         'Lanzamos la consulta 
         Dim bfParameter As New Cyrinex.Expertis.Business.Mnto.PreventivoActivo.DataPlanAnualPreventivo
-        ' Reached only when the year text is non-empty; that text must still convert to an
-        ' integer.
-        bfParameter.Año = CInt(Me.txtAño.Text)
+        ' Reached only when the year text is non-empty; text that is not a whole number is
+        ' refused with a message, as an empty year is.
+        Dim iAño As Integer
+        If Not Integer.TryParse(Me.txtAño.Text, iAño) Then
+            ExpertisApp.GenerateMessage("El Campo Año no es válido.", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        bfParameter.Año = iAño
         ' The business task gets the year and the control filters together, so the filters are
         ' applied in that query.
         bfParameter.Fil = e.Filter.InnerFilter
@@ -75,7 +80,7 @@ Public Class CIPlanAnualPreventivo
     End Sub
 
     Private Sub CIPreventivo_SetReportDesignObjects(ByVal sender As Object, ByVal e As ReportDesignObjectsEventArgs) Handles Me.SetReportDesignObjects
-        Dim FrmRevision As New FrmRevision
+        Using FrmRevision As New FrmRevision
         If FrmRevision.ShowDialog = DialogResult.OK Then
             e.Formulas("Año").Text = Me.txtAño.Text
             e.Formulas("FechaRevision").Text = CStr(FrmRevision.FechaRevision)
@@ -85,6 +90,7 @@ Public Class CIPlanAnualPreventivo
             ' Closing the revision dialog without OK cancels the report.
             e.Cancel = True
         End If
+        End Using
     End Sub
 
 #End Region
