@@ -120,7 +120,7 @@ Public Class CIPrevReal
         e.Filter.Add("IDActivo", FilterOperator.Like, Me.AdvActivo.Text, FilterType.String)
         e.Filter.Add("IDPreventivo", FilterOperator.Like, Me.AdvPreventivo.Text, FilterType.String)
         e.Filter.Add("IDClaseActivo", FilterOperator.Like, Me.AdvClaseActivo.Text, FilterType.String)
-        e.Filter.Add("IDCentroCoste", FilterOperator.Like, Me.AdvCentroCoste.Value, FilterType.String)
+        e.Filter.Add("IDCentroCoste", FilterOperator.Like, Me.AdvCentroCoste.Text, FilterType.String)
 
         ' Option Compare Text makes these string cases ignore case, so "Mod" matches the "MOD" tab
         ' key.
