@@ -40,8 +40,10 @@ Public Class CIPrevRealizado
     End Sub
 
     Private Sub TxtAnoFiltro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtAnoFiltro.KeyDown
-        If Not (Char.IsNumber(Chr(e.KeyValue)) OrElse Char.IsControl(Chr(e.KeyData)) _
-        OrElse Not (e.KeyCode < Keys.NumPad0 And e.KeyCode > Keys.NumPad9)) Then
+        If Not (Char.IsNumber(Chr(e.KeyValue)) OrElse Char.IsControl(Chr(e.KeyValue)) _
+        OrElse (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9) _
+        OrElse (e.KeyCode >= Keys.PageUp AndAlso e.KeyCode <= Keys.Down) OrElse e.KeyCode = Keys.Delete _
+        OrElse (e.KeyCode >= Keys.F1 AndAlso e.KeyCode <= Keys.F24) OrElse e.Control OrElse e.Alt) Then
             e.Handled = True
             e.SuppressKeyPress = True
         End If
@@ -62,7 +64,8 @@ Public Class CIPrevRealizado
         If Length(Me.TxtAnoFiltro.Text) > 0 Then
             ' Both bounds are exclusive, so only years 1001 to 9998 pass; 1000 and 9999 are
             ' rejected.
-            If CInt(Me.TxtAnoFiltro.Text) > 1000 And CInt(Me.TxtAnoFiltro.Text) < 9999 Then
+            Dim intAno As Integer
+            If Integer.TryParse(Me.TxtAnoFiltro.Text, intAno) AndAlso intAno > 1000 AndAlso intAno < 9999 Then
                 ' The remaining filters are added only when the year is valid; otherwise the query
                 ' is cancelled.
                 e.Filter.Add("AñoOT", FilterOperator.Equal, Me.TxtAnoFiltro.Text, FilterType.Formatted)
