@@ -21,10 +21,10 @@ Public Class CIPreventivo
         e.Filter.Add("IDClaseActivo", Expertis.Engine.FilterOperator.Equal, Me.AdvClaseActivo.Text, Expertis.Engine.FilterType.String)
         e.Filter.Add("IDZona", Expertis.Engine.FilterOperator.Equal, Me.AdvZona.Text, Expertis.Engine.FilterType.String)
         e.Filter.Add("UDTiempo", Expertis.Engine.FilterOperator.Equal, Me.CmbUdTiempo.Value, Expertis.Engine.FilterType.String)
-        ' Both date bounds are strict, so a plan whose FechaUltima equals the Desde or Hasta value
-        ' is left out of the list.
-        e.Filter.Add("FechaUltima", Expertis.Engine.FilterOperator.GreaterThan, Me.ClbFechaUltimaDesde.Value, Expertis.Engine.FilterType.DateTime)
-        e.Filter.Add("FechaUltima", Expertis.Engine.FilterOperator.LessThan, Me.ClbFechaUltimaHasta.Value, Expertis.Engine.FilterType.DateTime)
+        ' Both date bounds are inclusive, so a plan whose FechaUltima equals the Desde or Hasta value
+        ' is kept in the list.
+        e.Filter.Add("FechaUltima", Expertis.Engine.FilterOperator.GreaterThanOrEqual, Me.ClbFechaUltimaDesde.Value, Expertis.Engine.FilterType.DateTime)
+        e.Filter.Add("FechaUltima", Expertis.Engine.FilterOperator.LessThanOrEqual, Me.ClbFechaUltimaHasta.Value, Expertis.Engine.FilterType.DateTime)
     End Sub
 
     Private Sub CIPreventivo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -51,6 +51,7 @@ Public Class CIPreventivo
             ' without revision details.
             e.Cancel = True
         End If
+        objFrmRevision.Dispose()
 
     End Sub
 
