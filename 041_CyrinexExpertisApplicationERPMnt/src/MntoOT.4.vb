@@ -167,9 +167,10 @@ Partial Public Class MntoOT
 
         ' The detail dialog appears only when the task returns at least one entry.
         If aryRslt IsNot Nothing AndAlso aryRslt.Length > 0 Then
-            Dim frmDetalle As New DetalleActualizacionStock
-            frmDetalle.DataSource = aryRslt
-            frmDetalle.ShowDialog()
+            Using frmDetalle As New DetalleActualizacionStock
+                frmDetalle.DataSource = aryRslt
+                frmDetalle.ShowDialog()
+            End Using
         End If
     End Sub
 
@@ -253,9 +254,10 @@ Partial Public Class MntoOT
         Dim objLog As MntoOTLogProcess = CType(System.Runtime.Remoting.Messaging.CallContext.GetData(GetType(MntoOTLogProcess).Name), MntoOTLogProcess)
         System.Runtime.Remoting.Messaging.CallContext.FreeNamedDataSlot(GetType(MntoOTLogProcess).Name)
         If Not objLog Is Nothing AndAlso objLog.StockUpdateData IsNot Nothing AndAlso objLog.StockUpdateData.Length > 0 Then
-            Dim frmDetalle As New DetalleActualizacionStock
-            frmDetalle.DataSource = objLog.StockUpdateData
-            frmDetalle.ShowDialog()
+            Using frmDetalle As New DetalleActualizacionStock
+                frmDetalle.DataSource = objLog.StockUpdateData
+                frmDetalle.ShowDialog()
+            End Using
         End If
     End Sub
     Private Sub BloqueoInfo()
