@@ -31,7 +31,7 @@ Public Class MntoPartesTrabajo
     Private mstrDescHora As String
     ''' <summary>
     ''' Table that the lot and serial splits write into and then rebind to the grid. Desglose
-    ''' assigns it before each serial split. Lotes only fills it while it is still Nothing.
+    ''' assigns it before each serial split. Lotes assigns it before each lot split.
     ''' </summary>
     Private mDtGridLineas As DataTable
     Private MBlnBodegas As Boolean
@@ -1037,7 +1037,7 @@ Public Class MntoPartesTrabajo
                     End If
                 Next
 
-                If mDtGridLineas Is Nothing Then mDtGridLineas = CType(Me.GridMateriales.DataSource, DataTable)
+                mDtGridLineas = CType(Me.GridMateriales.DataSource, DataTable)
                 'Eliminamos del dt final todas aquellas lineas queex articulo q se va a gestionar mediante lotes
                 If Not mDtGridLineas Is Nothing AndAlso mDtGridLineas.Rows.Count > 0 Then
                     ' Every pending (added or modified) line of the same article is deleted, not
