@@ -172,7 +172,7 @@ Public Class frmPartesOTRuta
             If Length(CmbRutaOT.Value) > 0 Then
                 If Length(CmbFechaPlanificacion.Value) > 0 Then
                     If Length(AdvHora.Text) > 0 Then
-                        If Length(NtbTasa.Value) > 0 Then
+                        If Length(NtbTasa.Value) > 0 AndAlso NtbTasa.Value > 0 Then
                             If TxtTiempoHoras.Value > 0 Then
                                 If ExpertisApp.GenerateMessage("Se va a proceder a la generación de una línea del Parte de Trabajo por cada OT afectada. ¿Desea continuar?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
