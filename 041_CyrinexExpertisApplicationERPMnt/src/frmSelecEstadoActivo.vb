@@ -62,10 +62,10 @@ Partial Public Class frmSelecEstadoActivo
         ' An unknown asset leaves both text boxes blank without an error.
         If dtAct.Rows.Count > 0 Then
             TxtActivoActual.Text = dtAct.Rows(0)("DescActivo")
-            ' Assumes the asset's current state is among the states loaded above; with no match,
-            ' rows is empty and rows(0) throws.
+            ' If the asset's current state is not among the states loaded above,
+            ' rows is empty and the state box stays blank.
             rows = dt.Select("IDEstadoActivo = '" & dtAct.Rows(0)("IDEstadoActivo") & "'")
-            TxtEstadoActivo.Text = rows(0)("DescEstadoActivo")
+            If rows.Length > 0 Then TxtEstadoActivo.Text = rows(0)("DescEstadoActivo")
         End If
     End Sub
 
