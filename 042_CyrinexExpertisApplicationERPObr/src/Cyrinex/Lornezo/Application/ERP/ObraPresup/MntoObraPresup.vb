@@ -346,11 +346,9 @@ Partial Public Class MntoObraPresup
                     ElseIf blnPorMultiNivelTrabajo Then
                         If mblnAplicarMultinivel Then
                             If Length(drTrabajos("Hijos")) > 0 Then
-                                ' With Or, a row matches either the current work or any of its
-                                ' listed children.
-                                flt.UnionOperator = FilterUnionOperator.Or
-                                flt.Add(New NumberFilterItem("IDTrabajoPresup", drTrabajos("IDTrabajoPresup")))
-                                flt.Add(New InListFilterItem("IDTrabajoPresup", Split(drTrabajos("Hijos"), ",")))
+                                ' The list holds the current work and its listed children, so a
+                                ' row matches either of them.
+                                flt.Add(New InListFilterItem("IDTrabajoPresup", Split(drTrabajos("IDTrabajoPresup") & "," & drTrabajos("Hijos"), ",")))
                             Else
                                 ' With no children recorded, only the current work's own lines are
                                 ' shown, whereas FiltrarGridTrabajos shows no rows in this case.
