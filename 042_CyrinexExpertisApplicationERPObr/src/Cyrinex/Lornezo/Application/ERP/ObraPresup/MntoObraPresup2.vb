@@ -183,7 +183,7 @@ Namespace Global.Cyrinex.Expertis.Application.ERP.ObraPresup
                         e.Row.Cells("IDTrabajoIncremento").ImageIndex = 8
                         For Each DtCol As DataColumn In ndMOD.Data.Columns
                             If DtCol.ColumnName <> "Secuencia" And DtCol.ColumnName <> "CodTrabajo" And DtCol.ColumnName <> "DescCategoria" _
-                             And DtCol.ColumnName <> "DesHora" And DtCol.ColumnName <> "TipoIncremento" And DtCol.ColumnName <> "IDTrabajoIncremento" _
+                             And DtCol.ColumnName <> "DescHora" And DtCol.ColumnName <> "TipoIncremento" And DtCol.ColumnName <> "IDTrabajoIncremento" _
                              And DtCol.ColumnName <> "ImpPresupModVentaA" Then
                                 If e.Row.Table.Columns.Contains(DtCol.ColumnName) Then
                                     e.Row.Cells(DtCol.ColumnName).Text = String.Empty
