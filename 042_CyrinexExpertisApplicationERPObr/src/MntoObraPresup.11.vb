@@ -341,8 +341,7 @@ Partial Public Class MntoObraPresup
                                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             If CBool(GridMateriales.Value("TipoIncremento")) Then
-                blnError = True
-                Me.ValidaADDIncrementos(GridMateriales)
+                blnError = Me.ValidaADDIncrementos(GridMateriales)
             End If
         End If
 
