@@ -23,9 +23,9 @@ Partial Public Class MntoObraPresup
         With GridCentros
             Dim ga As Janus.Windows.GridEX.GridArea
             ga = .HitTest()
-            ' Clicks on the column header pass this test as well as clicks on a cell, so either
-            ' can open the search.
-            If ga = Janus.Windows.GridEX.GridArea.Cell OrElse ga = Janus.Windows.GridEX.GridArea.RecordOrColumnHeader Then
+            ' Only clicks on a cell pass this test, so a click on the column header does not
+            ' open the search.
+            If ga = Janus.Windows.GridEX.GridArea.Cell Then
                 Dim objColumn As Janus.Windows.GridEX.GridEXColumn
                 objColumn = CType(.ColumnFromPoint(), Janus.Windows.GridEX.GridEXColumn)
                 If Not IsNothing(objColumn) Then
