@@ -112,7 +112,7 @@ Partial Public Class MntoObraPresup
             Case GridMateriales.EntityName
                 ' The flag keeps its last value until a materials response carries Configurable
                 ' again.
-                If e.Data.ContainsKey("Configurable") Then
+                If Not IsNothing(e.Data) AndAlso e.Data.ContainsKey("Configurable") Then
                     mblnAbrirEvaluador = Nz(e.Data.Item("Configurable"), False)
                 End If
         End Select
