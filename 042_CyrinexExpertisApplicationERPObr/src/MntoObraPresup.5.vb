@@ -145,6 +145,8 @@ Partial Public Class MntoObraPresup
             End If
         Loop
 
+        ObjFichero.Close()
+
         ' An empty file gives an empty array. Text after the last "|" is never returned.
         Return StFichero
     End Function
