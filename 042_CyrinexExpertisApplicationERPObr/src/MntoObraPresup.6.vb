@@ -218,8 +218,9 @@ Partial Public Class MntoObraPresup
         End If
 
         ' A missing node or missing data counts as having no works.
-        If ndTrabajos Is Nothing OrElse ndTrabajos.Data Is Nothing _
-        OrElse ndTrabajos.Data.Rows.Count = 0 Then
+        If bdActivo = Janus.Windows.GridEX.InheritableBoolean.True AndAlso _
+        (ndTrabajos Is Nothing OrElse ndTrabajos.Data Is Nothing _
+        OrElse ndTrabajos.Data.Rows.Count = 0) Then
             ExecuteActions.Commands(cnBC3).Enabled = Janus.Windows.UI.InheritableBoolean.True
         Else
             ExecuteActions.Commands(cnBC3).Enabled = Janus.Windows.UI.InheritableBoolean.False
