@@ -322,6 +322,7 @@ Partial Public Class MntoObraPresup
                 strCodigoTrabajo = strCodTrabaPadre
             Else
                 fFind.Add(New IsNullFilterItem("IDTrabajoPresupPadre", True))
+                strCodigoTrabajo = strCodTrabaPadre
             End If
             dvTrabajos.RowFilter = fFind.Compose(New AdoFilterComposer)
 
