@@ -255,6 +255,8 @@ Public Class CIFacturacion
 
                         End If
 
+                        Me.Cursor = Cursors.Default
+
                     Else
                         ExpertisApp.GenerateMessage("Las líneas seleccionadas no se pueden facturar.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End If
