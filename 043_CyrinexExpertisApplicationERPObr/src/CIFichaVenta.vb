@@ -57,7 +57,7 @@ Public Class CIFichaVenta
     Private Sub AccionGenerarIRPF()
         ' At least one unit must be checked before the year and signature dialog is shown.
         If Me.Grid.CheckedRecordsCount > 0 Then
-            Dim frm As New frmAnoIRPF
+            Using frm As New frmAnoIRPF
 
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim dt As DataTable = Me.Grid.CheckedRecords
@@ -70,6 +70,7 @@ Public Class CIFichaVenta
             Else
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
+            End Using
         Else
             Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("No se han seleccionado líneas.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
