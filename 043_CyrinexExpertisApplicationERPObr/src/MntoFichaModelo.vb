@@ -110,7 +110,7 @@ Partial Public Class MntoFichaModelo
     Private Sub Grids_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles GridCadencia.FormattingRow, GridVtos.FormattingRow
 
         If e.Row.RowType = Janus.Windows.GridEX.RowType.Record Then
-            If e.Row.Cells("TipoFactura").Value = enumoptvTipoFactura.Final Then
+            If e.Row.Cells("TipoFactura").Value = optvTipoFactura.Final Then
                 e.Row.RowStyle = GridCadencia.FormatStyles("FacturaFinalFormatStyle")
             End If
         End If
