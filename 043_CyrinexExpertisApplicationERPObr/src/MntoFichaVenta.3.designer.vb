@@ -378,6 +378,7 @@ Partial Public Class MntoFichaVenta
         '
         'ulDescGaraje2
         '
+        Me.TryDataBinding(Me.ulDescGaraje2, New System.Windows.Forms.Binding("Text", Me.AdvIDGaraje2, "DescLocal", True))
         Me.ulDescGaraje2.Location = New System.Drawing.Point(137, 68)
         Me.ulDescGaraje2.Name = "ulDescGaraje2"
         Me.ulDescGaraje2.Size = New System.Drawing.Size(150, 23)
@@ -486,6 +487,7 @@ Partial Public Class MntoFichaVenta
         '
         'txtEdificioGaraje1
         '
+        Me.TryDataBinding(Me.txtEdificioGaraje1, New System.Windows.Forms.Binding("Text", Me.AdvIDGaraje1, "Edificio", True))
         Me.txtEdificioGaraje1.DisabledBackColor = System.Drawing.Color.White
         Me.txtEdificioGaraje1.Enabled = False
         Me.txtEdificioGaraje1.Location = New System.Drawing.Point(292, 43)
