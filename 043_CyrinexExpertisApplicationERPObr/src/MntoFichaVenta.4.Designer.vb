@@ -437,7 +437,7 @@ Partial Public Class MntoFichaVenta
         '
         'OpenDialog1
         '
-        Me.OpenDialog1.DefaultExt = "*.doc"
+        Me.OpenDialog1.DefaultExt = "doc"
         '
         'lblIDTrastero11
         '
