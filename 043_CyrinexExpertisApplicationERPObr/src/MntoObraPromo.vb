@@ -40,9 +40,9 @@ Public Class MntoObraPromo
 
 
     Private Sub MntoObraPromo_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles Me.SetPredefinedFilter
-        ' The search excludes records of type OParaLocales. RecordAdded and BusinessCalling
+        ' The search shows only records of type OProForma. RecordAdded and BusinessCalling
         ' use OProForma, so all three must stay in step.
-        e.Filter.Add("TipoMnto", Cyrinex.Expertis.Engine.FilterOperator.NotEqual, enumTipoObra.OParaLocales, Cyrinex.Expertis.Engine.FilterType.Numeric)
+        e.Filter.Add("TipoMnto", Cyrinex.Expertis.Engine.FilterOperator.Equal, enumTipoObra.OProForma, Cyrinex.Expertis.Engine.FilterType.Numeric)
     End Sub
 
     Private Sub MntoObraPromo_RecordAdded(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.RecordAdded
@@ -183,8 +183,7 @@ Public Class MntoObraPromo
 
     Private Sub CmdUrlIRPF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdUrlIRPF.Click
         OpenDialog1.InitialDirectory = ExpertisApp.Path()
-        OpenDialog1.ShowDialog()
-        If OpenDialog1.FileName <> String.Empty Then Me.txtUrlIRPF.Text = OpenDialog1.FileName
+        If OpenDialog1.ShowDialog() = DialogResult.OK AndAlso OpenDialog1.FileName <> String.Empty Then Me.txtUrlIRPF.Text = OpenDialog1.FileName
     End Sub
 
     Private Sub GridTipoLocal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridTipoLocal.Click
