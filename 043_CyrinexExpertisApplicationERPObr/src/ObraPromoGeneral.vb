@@ -159,6 +159,7 @@ Module ObraPromoGeneral
 
                     If Not objWrd Is Nothing Then
 
+                        Try
                         objDoc = objWrd.Documents.Open(DocumentoDestino)
 
                         Dim dt1 As DataTable
@@ -199,6 +200,11 @@ Module ObraPromoGeneral
                             ' which the batch caller counts as a failure.
                             DocumentoDestino = String.Empty
                         End If
+
+                        Catch
+                            objWrd.Quit(0)
+                            Throw
+                        End Try
 
                         ' The document is saved before Word quits, so the replacements are
                         ' kept.
@@ -348,6 +354,7 @@ Module ObraPromoGeneral
 
                         If Not objWrd Is Nothing Then
 
+                            Try
                             objDoc = objWrd.Documents.Open(DocumentoDestino)
 
                             'Empresa
@@ -443,6 +450,11 @@ Module ObraPromoGeneral
                             End If
 
                             objDoc.Save()
+
+                            Catch
+                                objWrd.Quit(0)
+                                Throw
+                            End Try
 
                             objWrd.Quit()
 
@@ -718,6 +730,8 @@ Module ObraPromoGeneral
                         Case "Importe"
                             If IsNumeric(dr(dc.ColumnName)) Then
                                 objWrdFind.Replacement.Text = FormatNumber(dr(dc.ColumnName), 2, , , TriState.True)
+                            Else
+                                objWrdFind.Replacement.Text = String.Empty
                             End If
 
                         Case "DatosPiso"
@@ -775,7 +789,9 @@ Module ObraPromoGeneral
                         ' Buyer placeholders carry the buyer's contract order. For example,
                         ' column Nombre for OrdenContrato 2 matches "<cp_Nombre2>".
                         objWrdFind.Text = "<cp_" & dc.ColumnName & drDatos("OrdenContrato") & ">"
-                        If dc.ColumnName = "EstadoCivil" Then
+                        If (dc.ColumnName = "EstadoCivil" Or dc.ColumnName = "Regimen") AndAlso IsDBNull(drDatos(dc.ColumnName)) Then
+                            objWrdFind.Replacement.Text = String.Empty
+                        ElseIf dc.ColumnName = "EstadoCivil" Then
                             objWrdFind.Replacement.Text = ValorEnumerado("opccEstadoCivil", drDatos(dc.ColumnName))
                         ElseIf dc.ColumnName = "Regimen" Then
                             objWrdFind.Replacement.Text = ValorEnumerado("opccRegimen", drDatos(dc.ColumnName))
@@ -788,6 +804,8 @@ Module ObraPromoGeneral
                         objWrdFind.Text = "<#" & dc.ColumnName & "#>"
                         If IsNumeric(drDatos(dc.ColumnName)) Then
                             objWrdFind.Replacement.Text = NumberToString.ImporteTexto(Nz(drDatos(dc.ColumnName), 0))
+                        Else
+                            objWrdFind.Replacement.Text = String.Empty
                         End If
                     Case ConceptoSustitucion.ClaseVencimiento
                         ' Placeholders are numbered by due-date class. For example, NumEfectos
@@ -803,6 +821,8 @@ Module ObraPromoGeneral
                                 objWrdFind.Execute(Replace:=2)
                                 objWrdFind.Text = "<vcto_" & dc.ColumnName & "Texto" & drDatos("TipoVencimiento") & ">"
                                 objWrdFind.Replacement.Text = NumberToString.MesTexto(Month(drDatos(dc.ColumnName)))
+                            Else
+                                objWrdFind.Replacement.Text = String.Empty
                             End If
 
                         ElseIf dc.ColumnName = "NumEfectos" Then
@@ -811,6 +831,8 @@ Module ObraPromoGeneral
                         Else
                             If IsNumeric(drDatos(dc.ColumnName)) Then
                                 objWrdFind.Replacement.Text = FormatNumber(drDatos(dc.ColumnName), 2, , , TriState.True)
+                            Else
+                                objWrdFind.Replacement.Text = String.Empty
                             End If
                         End If
 
@@ -820,6 +842,8 @@ Module ObraPromoGeneral
                         objWrdFind.Text = "<#vcto_" & dc.ColumnName & drDatos("TipoVencimiento") & "#>"
                         If IsNumeric(drDatos(dc.ColumnName)) Then
                             objWrdFind.Replacement.Text = NumberToString.ImporteTexto(Nz(drDatos(dc.ColumnName), 0))
+                        Else
+                            objWrdFind.Replacement.Text = String.Empty
                         End If
 
                     Case ConceptoSustitucion.Normal
@@ -836,6 +860,8 @@ Module ObraPromoGeneral
                                 ' The long date format follows the regional settings of the
                                 ' machine running Word.
                                 objWrdFind.Replacement.Text = FormatDateTime(drDatos(dc.ColumnName), DateFormat.LongDate)
+                            Else
+                                objWrdFind.Replacement.Text = String.Empty
                             End If
                         ElseIf IsNumeric(drDatos(dc.ColumnName)) Then
                             ' The value is written with two decimals and digit grouping from
