@@ -153,7 +153,7 @@ Partial Public Class MntoObras
     ''' </summary>
     Protected Overridable Sub InicializarTabTipoCertificacion()
 
-        DirectCast(GridCertificacion.DataSource, DataTable).DefaultView.RowFilter = ""
+        If Not IsNothing(GridCertificacion.DataSource) Then DirectCast(GridCertificacion.DataSource, DataTable).DefaultView.RowFilter = ""
         blnTabTiposCertificacionVisible = False
         If Not IsNothing(GridCertificacion.DataSource) AndAlso GridCertificacion.RowCount > 0 Then EsClienteProduccion()
         TabTiposCertificacion.Visible = blnTabTiposCertificacionVisible
