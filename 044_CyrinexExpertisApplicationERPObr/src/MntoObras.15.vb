@@ -333,10 +333,11 @@ Partial Public Class MntoObras
             Case ndCentros.EntityName
                 dt = ndCentros.Data
         End Select
-        ' A duplicate is an existing row whose IDTipoTrabajoIncremento equals the increment
-        ' chosen on the current grid row.
+        ' A duplicate is an existing row of the same job whose IDTrabajoIncremento equals the
+        ' increment chosen on the current grid row.
         Dim nIncrementos As Integer = (From dr As DataRow In dt _
-                                        Where dr("IDTipoTrabajoIncremento") = Grid.Value("IDTrabajoIncremento") _
+                                        Where Not dr.IsNull("IDTrabajoIncremento") AndAlso dr("IDTrabajoIncremento") = Grid.Value("IDTrabajoIncremento") _
+                                        AndAlso Engine.Global.Eq(dr("IDTrabajo"), Grid.Value("IDTrabajo")) _
                                         ).Count
         If nIncrementos > 0 Then
             ExpertisApp.GenerateMessage("Ya existe este incremento para este trabajo.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -379,7 +380,7 @@ Partial Public Class MntoObras
                 If Length(drTrabajos("QPrev")) > 0 Then .Columns("QPrevTrabajo").DefaultValue = drTrabajos("QPrev")
                 ' Facturable is inherited from the job only when the job bills by milestones.
                 ' Otherwise it keeps the False default set above.
-                If Length(drTrabajos("Facturable")) > 0 AndAlso drTrabajos("TipoFacturacion") = enumotTipoFacturacion.HitosdeFacturacion Then .Columns("Facturable").DefaultValue = drTrabajos("Facturable")
+                If Length(drTrabajos("Facturable")) > 0 AndAlso Nz(drTrabajos("TipoFacturacion"), enumotTipoFacturacion.porConcepto) = enumotTipoFacturacion.HitosdeFacturacion Then .Columns("Facturable").DefaultValue = drTrabajos("Facturable")
             Else
                 ' These defaults are cleared so that a job chosen on an earlier focus does not
                 ' carry over to new lines outside by-level mode.
