@@ -48,8 +48,8 @@ Partial Public Class MntoObras
                             .Columns("CodTrabajo").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.ButtonCell
                         End If
                     Case "HorasPrevMOD"
-                        ' Hours are blocked on manual lines in this grid.
-                        If CBool(.Value("Manual")) Then
+                        ' Hours here are editable only on manual lines.
+                        If Not CBool(.Value("Manual")) Then
                             e.Cancel = True
                         End If
                 End Select
@@ -173,7 +173,7 @@ Partial Public Class MntoObras
     End Sub
     Protected Overridable Sub GridCentrosPrev_EditingCell(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles GridCentrosPrev.EditingCell
         With Me.GridCentrosPrev
-            ' Same editing rules as GridMODPrev_EditingCell, except for the hours column.
+            ' Same editing rules as GridMODPrev_EditingCell, with HorasPrevCentro as the hours column.
             If Nz(.Value("TipoIncremento"), Nothing) = enumSiNo.Si Then
                 If (e.Column.Key <> "Secuencia" And e.Column.Key <> "IDTrabajoIncremento") Then
                     e.Cancel = True
