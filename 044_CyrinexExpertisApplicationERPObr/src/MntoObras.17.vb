@@ -86,7 +86,7 @@ Partial Public Class MntoObras
                             And (Length(fila.Item("CodTrabajO")) AndAlso _
                             fila.Item("CodTrabajo") = Me.GridCertificacionTrabajo.Value("CodTrabajo") Or _
                             (Length(fila.Item("CodTrabajo")) = 0 AndAlso _
-                            Length(Me.GridCertificacionTrabajo.Value("CodTrabajo"))) = 0)).Count
+                            Length(Me.GridCertificacionTrabajo.Value("CodTrabajo")) = 0))).Count
 
                 If c > 0 Then
                     e.Cancel = True
