@@ -195,6 +195,8 @@ Partial Public Class MntoObras
         If blnTabTiposCertificacionVisible Then
             If TabTiposCertificacion.SelectedTab.Key = "Produccion" Then
                 TipoTarifaProfesional = BusinessEnum.enumTipoCertificacion.Produccion
+            ElseIf TabTiposCertificacion.SelectedTab.Key = "Cliente" Then
+                TipoTarifaProfesional = BusinessEnum.enumTipoCertificacion.Cliente
             End If
         Else
             ' The grid's DataSource must be a DataTable. With the tabs hidden, any row with Estado
