@@ -160,8 +160,10 @@ Partial Public Class MntoObras
     End Sub
 
     Protected Overridable Sub AccionNuevaTarea()
-        ' Tasks cannot be added to a closed job. The check reads the card's job row.
-        If drTrabajos("Estado") <> enumotEstado.otEstadoCerrado Then
+        ' Tasks cannot be added to a closed job. The check reads the row of the job under the grid cursor.
+        Dim drTrabajoGrid As DataRow = GetdrTrabajos(GridTrabajos.GetValue("IDTrabajo"))
+        If drTrabajoGrid Is Nothing Then Exit Sub
+        If drTrabajoGrid("Estado") <> enumotEstado.otEstadoCerrado Then
             ObrasGeneral.AbrirMantenimientoTarea(0, False, CurrentRow("IDObra"), CurrentRow("NObra"), GridTrabajos("IDTrabajo"), GridTrabajos("CodTrabajo") & String.Empty, "")
         Else
             ExpertisApp.GenerateMessage("No se puede asignar tareas a un trabajo cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
