@@ -220,7 +220,7 @@ Public Class CIOFCtrlEstructura
     Private Sub CIOFCtrlEstructura_CheckingRecord(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.CheckingEventArgs) Handles Me.CheckingRecord
         ' A row that already has a movement line but no IDOrdenEstructura cannot be checked;
         ' EditingCell applies the same rule to both quantity columns.
-        If Length(e.Row.Cells("IDLineaMovimiento").Value) > 0 AndAlso Length(Grid.GetValue("IDOrdenEstructura")) = 0 Then
+        If Length(e.Row.Cells("IDLineaMovimiento").Value) > 0 AndAlso Length(e.Row.Cells("IDOrdenEstructura").Value) = 0 Then
             e.Cancel = True
         End If
     End Sub
@@ -484,9 +484,9 @@ Public Class CIOFCtrlEstructura
 
         Dim oFDU As DataFactorDobleUnidad
         Dim Factor As Double
-        ' When CantidadMarca2 already holds a value and CantidadMarca1 is edited, neither branch
-        ' runs and nothing is recalculated.
-        If Length(Grid.Value("CantidadMarca2")) > 0 AndAlso ColumnName = "CantidadMarca2" Then
+        ' When CantidadMarca2 already holds a value, the edited column drives the recalculation
+        ' of the other one.
+        If Length(Grid.Value("CantidadMarca2")) > 0 Then
             If Not Checking Then
                 ' When both internal units are the same, the second quantity simply mirrors the
                 ' first.
