@@ -81,7 +81,7 @@ Public Class CIOrdenEstructuraLotes
                 Dim dtLotesAsignar As DataTable = Nothing
 
                 For Each drTrabajo As DataRow In dr
-                    Dim f As New frmAsignarLotes
+                    Using f As New frmAsignarLotes
                     f.IDAlmacen = mIDAlmacen
 
                     f.ulIDArticulo.Text = CStr(drTrabajo("IDComponente"))
@@ -109,7 +109,7 @@ Public Class CIOrdenEstructuraLotes
                                 dr2("Secuencia") = drTrabajo("Secuencia")
                                 ' Every lot chosen for a line gets the same value, e.g.
                                 ' StockFisico 100 and QAsignada 30 give 70.
-                                dr2("StockFisicoNew") = (drTrabajo("StockFisico") - drTrabajo("QAsignada"))
+                                dr2("StockFisicoNew") = (drTrabajo("StockFisico") - Nz(drTrabajo("QAsignada"), 0))
                                 dtLotesAsignar.Rows.Add(dr2.ItemArray)
                             Next
                         End If
@@ -117,6 +117,7 @@ Public Class CIOrdenEstructuraLotes
                         ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
                     End If
+                    End Using
                 Next
 
                 ' Nothing is sent if every dialog returned OK with no lots checked.
