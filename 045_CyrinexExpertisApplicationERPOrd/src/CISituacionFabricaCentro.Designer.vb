@@ -155,7 +155,7 @@ Partial Public Class CISituacionFabricaCentro
         '
         'CmbActiva
         '
-        Me.TryDataBinding(Me.CmbActiva, New System.Windows.Forms.Binding("Value", Me, "Estado", True))
+        Me.TryDataBinding(Me.CmbActiva, New System.Windows.Forms.Binding("Value", Me, "Activa", True))
         CmbActiva_DesignTimeLayout.LayoutString = resources.GetString("CmbActiva_DesignTimeLayout.LayoutString")
         Me.CmbActiva.DesignTimeLayout = CmbActiva_DesignTimeLayout
         Me.CmbActiva.DisabledBackColor = System.Drawing.Color.White
