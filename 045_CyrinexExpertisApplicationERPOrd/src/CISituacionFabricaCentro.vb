@@ -44,6 +44,7 @@ Public Class CISituacionFabricaCentro
             frmOrigen.DtOrigen = dt
             frmOrigen.ShowDialog()
         End If
+        frmOrigen.Dispose()
     End Sub
 
     Private Sub AplicarFiltros(ByRef e As Engine.UI.QueryExecutingEventArgs)
