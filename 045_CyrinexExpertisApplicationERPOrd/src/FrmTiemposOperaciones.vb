@@ -363,7 +363,11 @@ Public Class FrmTiemposOperaciones
                     DtRuta.Rows(0).Item("CantidadTiempo") = (1 / (dblTiempo * DblFactorTiempo))
                     NtbCantidadTiempo.Value = DtRuta.Rows(0).Item("CantidadTiempo")
 
-                    DtRuta.Rows(0).Item("CantidadTiempo100") = (1 / (dblTiempo * DblFactorTiempo)) * (100 / NtbRendimiento.Value)
+                    If NtbRendimiento.Value > 0 Then
+                        DtRuta.Rows(0).Item("CantidadTiempo100") = (1 / (dblTiempo * DblFactorTiempo)) * (100 / NtbRendimiento.Value)
+                    Else
+                        DtRuta.Rows(0).Item("CantidadTiempo100") = (1 / (dblTiempo * DblFactorTiempo))
+                    End If
                     NtbCantidadTiempo100.Value = DtRuta.Rows(0).Item("CantidadTiempo100")
                 End If
             End If
@@ -445,7 +449,7 @@ Public Class FrmTiemposOperaciones
             DtRuta.Rows(0).Item("Rendimiento") = xRound(CDbl(NtbRendimiento.Value), 2)
         End If
 
-        If NtbCantidadTiempo.Value > 0 And Not Len(NtbCantidadTiempo.Value) = 0 Then
+        If NtbCantidadTiempo.Value > 0 And Not Len(NtbCantidadTiempo.Value) = 0 And NtbRendimiento.Value > 0 Then
             Dim CantidadTiempo100 As Double = CDbl((NtbCantidadTiempo.Value * 100) / NtbRendimiento.Value)
             NtbCantidadTiempo100.Value = CantidadTiempo100
             DtRuta.Rows(0).Item("CantidadTiempo100") = CantidadTiempo100
@@ -549,8 +553,8 @@ Public Class FrmTiemposOperaciones
 
     ''' <summary>
     ''' Needs IDRutaOP, IDCentro and Cantidad from the caller, and the lookup is skipped when any of
-    ''' them is empty. Price breaks apply from QDesde up. No sort is passed, so the first returned
-    ''' row at or below the quantity is used, and no match sets the cost to 0.
+    ''' them is empty. Price breaks apply from QDesde up. The returned row with the highest QDesde
+    ''' at or below the quantity is used, and no match sets the cost to 0.
     ''' </summary>
     Private Sub LoadPrecioProveedor()
         If Length(AdvProveedor.Value) > 0 AndAlso Length(MIDRutaOP) > 0 AndAlso Length(MIDCentro) > 0 AndAlso Length(MCantidad) > 0 Then
@@ -561,7 +565,7 @@ Public Class FrmTiemposOperaciones
             Fltr.Add("IDProveedor", FilterOperator.Equal, AdvProveedor.Text)
             Dim dtPrecio As DataTable = (New RutaProveedorLinea()).Filter(Fltr, Nothing, Nothing)
             If Not dtPrecio Is Nothing AndAlso dtPrecio.Rows.Count > 0 Then
-                NtbCosteOperacionE.Value = dtPrecio.Rows(0)("PrecioA")
+                NtbCosteOperacionE.Value = dtPrecio.Select("", "QDesde DESC")(0)("PrecioA")
             Else
                 NtbCosteOperacionE.Value = 0
             End If
