@@ -106,6 +106,7 @@ Partial Public Class frmVariablesEnsayo
                             If _formularioDef.ShowDialog() = DialogResult.OK Then
                                 .SetValue("Texto", _formularioDef.Texto)
                             End If
+                            _formularioDef.Dispose()
                     End Select
                 End If
             End If
