@@ -159,8 +159,8 @@ Public Class Impresora
             ' Generar el resto de etiquetas
             For Each row In dt.Rows
                 If row("Cantidad") < mPiezasCaja Then
-                    i = 1
-                    cantRestante = 0
+                    i = 0
+                    cantRestante = row("Cantidad")
                 ElseIf mPiezasCaja <> 0 Then
                     ' Full boxes and remainder, e.g. Cantidad 25 with PiezasCaja 10 gives two
                     ' labels of 10 here and one of 5 below.
