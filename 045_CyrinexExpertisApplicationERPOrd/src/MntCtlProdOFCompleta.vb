@@ -229,6 +229,8 @@ Public Class MntCtlProdOFCompleta
 
     Private Sub InicializarDatos()
         Me.mLoteArticulo = Nothing
+        Me.mRechazadas = Nothing
+        Me.mDudosas = Nothing
         Me.mLotesComponente.LoteCollection.Clear()
         Me.mSerieComponente.SerieCollection.Clear()
 
@@ -565,8 +567,13 @@ Public Class MntCtlProdOFCompleta
                     If Me.grxMateriales.Value("QDescontar") >= 0 Then
                         Me.mSerieComponente.ClaseMovimiento = ClaseMovimiento.Salida
                         Me.mSerieComponente.ValorPorDefectoSeleccionEstado = "4"
+                        Me.mSerieComponente.Filtro.Clear()
+                        Me.mSerieComponente.Filtro.Add(New BooleanFilterItem("Disponible", True))
+                        Me.mSerieComponente.ModoRecuentoSalidas = ModoRecuentoSalidas.PrecintasDisponibles
+                        Me.mSerieComponente.FiltroPorAlmacen = True
                         Me.mSerieComponente.UsarColumnaSeleccion = True
                     Else
+                        Me.mSerieComponente.ClaseMovimiento = ClaseMovimiento.Entrada
                         Me.mSerieComponente.ValorPorDefectoSeleccionEstado = "0"
                         Me.mSerieComponente.Filtro.Clear()
                         Me.mSerieComponente.Filtro.Add(New BooleanFilterItem("Baja", True))
