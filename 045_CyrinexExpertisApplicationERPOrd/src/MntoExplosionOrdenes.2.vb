@@ -355,6 +355,7 @@ Partial Public Class MntoExplosionOrdenes
             Dim TNTSeleccionado As Windows.Forms.TreeNode = TvOrdenes.GetNodeAt(e.X, e.Y)
 
             If Not IsNothing(TNTSeleccionado) Then
+                TvOrdenes.SelectedNode = TNTSeleccionado
                 mnuAbrirOrdenExp.Visible = True
                 mnuAbrirOrdenImp.Visible = False
 
@@ -395,6 +396,7 @@ Partial Public Class MntoExplosionOrdenes
             Dim TNTSeleccionado As Windows.Forms.TreeNode = TvImplosion.GetNodeAt(e.X, e.Y)
 
             If Not IsNothing(TNTSeleccionado) Then
+                TvImplosion.SelectedNode = TNTSeleccionado
                 mnuAbrirOrdenExp.Visible = False
                 mnuAbrirOrdenImp.Visible = True
 
