@@ -28,7 +28,7 @@ Public Class MntoGeneraOfDePedido
         ' priorities.
         EnumData.PopulateValueList("enumpvcprioridad", Me.Grid.Columns("Prioridad"))
         Me.CmbPrioridad.DataSource = New EnumData("enumpvcprioridad")
-        Me.Grid.Columns("Prioridad").EditType = Janus.Windows.GridEX.EditType.NoEdit
+        Me.Grid.Columns("Prioridad").EditType = Janus.Windows.GridEX.EditType.DropDownList
 
         Dim Parametro As New Parametro
         ' PEC and the minimum-lot setting are read once here and used by the check calculation.
