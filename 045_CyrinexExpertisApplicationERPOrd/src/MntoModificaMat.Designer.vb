@@ -201,7 +201,7 @@ Option Explicit On
         '
         'AdvIDArticulo
         '
-        Me.AdvIDArticulo.ASSelectedFields = New Cyrinex.Expertis.Engine.UI.ASSelectedFields(New Cyrinex.Expertis.Engine.UI.ASSelectedField() {New Cyrinex.Expertis.Engine.UI.ASSelectedField("DescArticulo", Me.LblIDArticulo)})
+        Me.AdvIDArticulo.ASSelectedFields = New Cyrinex.Expertis.Engine.UI.ASSelectedFields(New Cyrinex.Expertis.Engine.UI.ASSelectedField() {New Cyrinex.Expertis.Engine.UI.ASSelectedField("DescArticulo", Me.UlblIDArticulo)})
         Me.TryDataBinding(Me.AdvIDArticulo, New System.Windows.Forms.Binding("Text", Me, "IDArticulo", True))
         Me.AdvIDArticulo.DisabledBackColor = System.Drawing.Color.White
         Me.AdvIDArticulo.DisplayField = "IDArticulo"
