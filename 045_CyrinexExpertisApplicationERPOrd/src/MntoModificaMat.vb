@@ -50,15 +50,16 @@ Public Class MntoModificaMat
         End With
 
         Dim dtvDatos As New DataTable
-        dtvArticulo = vArticulo.Filter(New FilterItem("IdArticulo", FilterOperator.Equal, CurrentRow("IdArticulo")))
+        dtvArticulo = vArticulo.Filter(New FilterItem("IdArticulo", FilterOperator.Equal, IDArticulo))
 
+        If dtvArticulo Is Nothing OrElse dtvArticulo.Rows.Count = 0 OrElse IsDBNull(dtvArticulo.Rows(0).Item("Plazo")) Then Return dtmFecha
         vPlazo = dtvArticulo.Rows(0).Item("Plazo")
 
         vFiltroArtAlm = New Filter
         Dim de As New Cyrinex.Expertis.Business.Negocio.DataArtAlm
         de.IDArticulo = IDArticulo
         vAlmacenPredeterminado = ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Negocio.DataArtAlm, String)(AddressOf ArticuloAlmacen.AlmacenPredeterminadoArticulo, de)
-        vFiltroArtAlm.Add("IdArticulo", FilterOperator.Equal, CurrentRow("IdArticulo"))
+        vFiltroArtAlm.Add("IdArticulo", FilterOperator.Equal, IDArticulo)
         vFiltroArtAlm.Add("IdAlmacen", FilterOperator.Equal, vAlmacenPredeterminado)
         dtvArtAlm = vArtAlm.Filter(vFiltroArtAlm)
         If Not dtvArtAlm Is Nothing AndAlso dtvArtAlm.Rows.Count > 0 Then
@@ -77,15 +78,15 @@ Public Class MntoModificaMat
             lngDia = lngDia + vPlazo
         End If
 
-        ' Only one month of overflow is rolled over, and every month is counted as 31 days.
-        If lngDia > 31 Then
-            lngDia = lngDia - 31
+        ' Overflow is rolled over month by month, using each month's actual number of days.
+        While lngDia > Date.DaysInMonth(CInt(lngAno), CInt(lngMes))
+            lngDia = lngDia - Date.DaysInMonth(CInt(lngAno), CInt(lngMes))
             lngMes = lngMes + 1
             If lngMes > 12 Then
                 lngMes = lngMes - 12
                 lngAno = lngAno + 1
             End If
-        End If
+        End While
 
 
         Dim blnFechaOk As Boolean = False
