@@ -48,7 +48,7 @@ Public Class MntoModificaOf
         End With
         dtAux = New DataTable
         '' obtención del plazo del artículo
-        dtAux = objArt.Filter(New FilterItem("IdArticulo", FilterOperator.Equal, CurrentRow("IdArticulo")))
+        dtAux = objArt.Filter(New FilterItem("IdArticulo", FilterOperator.Equal, IDArticulo))
         ' The article must exist, because an empty result makes Rows(0) throw.
         Plazo = dtAux.Rows(0)("Plazo")
         '' obtención del lote mínimo para ese artículo en el almacén predeterminado
@@ -58,7 +58,7 @@ Public Class MntoModificaOf
         ' The minimum lot is read from the article's default warehouse only.
         IDAlmacen = ExpertisApp.ExecuteTask(Of DataArtAlm, String)(AddressOf ArticuloAlmacen.AlmacenPredeterminadoArticulo, oAlmacenDO)
 
-        ofilter.Add("IdArticulo", FilterOperator.Equal, CurrentRow("IdArticulo"))
+        ofilter.Add("IdArticulo", FilterOperator.Equal, IDArticulo)
         ofilter.Add("IdAlmacen", FilterOperator.Equal, IDAlmacen)
         dtAux = objArtAlm.Filter(ofilter)
         ' With no row for that warehouse, LoteMinimo stays 0 and the lead time is added just once.
@@ -83,6 +83,10 @@ Public Class MntoModificaOf
             '' no hay lote mínimo definido
             PDia = PDia + Plazo
         End If
+        dtmFechaAdaptada = dtmFecha.AddDays(PDia - dtmFecha.Day)
+        PDia = dtmFechaAdaptada.Day
+        PMes = dtmFechaAdaptada.Month
+        PAno = dtmFechaAdaptada.Year
 
         '' se comprueba si el día resultante es mayor que 31, entonces habrá que 
         '' cambiar el mes
@@ -93,7 +97,6 @@ Public Class MntoModificaOf
             '' el año. es decir que si se está solicitando un plazo de obtención de
             '' 31 días en el mes de Diciembre cambiar de año.
             PMes = PMes + 1
-            ' Day 33 of December becomes day 2 of January in the next year.
             If PMes > 12 Then
                 PMes = PMes - 12
                 PAno = PAno + 1
@@ -105,8 +108,8 @@ Public Class MntoModificaOf
         '' por parámetro, si se produce un error se incrementa el día de la fecha
         HaCambiadoElMes = False
 
-        ' Every month is assumed to have 31 days, so an invalid day is pushed forward one day at a
-        ' time. 30 February fails, then 31 fails, then 32 becomes 1 March.
+        ' The day was already rolled over with each month's actual length above, so the date is
+        ' valid and the loop ends at once.
         Do While Not HaCambiadoElMes
             Try
                 '' se crea una fecha con el día obtención del weeken de la semana
