@@ -136,7 +136,7 @@ Public Class MntoOrdenesACrear
 
                     ' Once any line is excluded, the result stays CantidadVaciaOnegativa, because
                     ' later valid lines do not reset it. This also happens when every line is
-                    ' excluded, and a confirmed run then gets empty tables.
+                    ' excluded, and a confirmed run then stops without creating orders.
                     CrearDatatables = LeerGridMensajes.CantidadVaciaOnegativa
 
                 End If
@@ -212,7 +212,7 @@ Public Class MntoOrdenesACrear
             If Me.TratarMensajes(LeerResultado) Then
 
                 'En el caso de que al final del proceso de síntesis no haya ningún registro salimos de todo el proceso de Síntesis.
-                If dtGrid.Rows.Count > 0 Then
+                If dtNuevos.Rows.Count > 0 Then
 
                     Me.Cursor = Cursors.WaitCursor
 
