@@ -259,10 +259,10 @@ Partial Public Class CIEmpresasAvanzadas
                             ' without text is compared as empty.
                             Dim strObservaciones As String = AbrirFormObservaciones(.Value("Texto") & String.Empty)
 
-                            ' Option Compare Text applies here as well, so a note edited only
-                            ' in letter case is not written back. The cell is written only
-                            ' when the text really differs.
-                            If .Value("Texto") & String.Empty <> strObservaciones Then
+                            ' String.Equals compares ordinally despite Option Compare Text, so
+                            ' a note edited only in letter case is also written back. The cell
+                            ' is written only when the text really differs.
+                            If Not String.Equals(.Value("Texto") & String.Empty, strObservaciones & String.Empty) Then
                                 .SetValue("Texto", strObservaciones)
                             End If
                     End Select
