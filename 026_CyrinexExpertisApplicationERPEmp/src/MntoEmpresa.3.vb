@@ -251,7 +251,7 @@ Partial Public Class MntoEmpresa
                             ' comparison does not fail on empty notes. The cell is written
                             ' only when the text changed, so just viewing a note does not
                             ' modify the row.
-                            If .Value("Texto") & String.Empty <> dsc & String.Empty Then _
+                            If Not String.Equals(.Value("Texto") & String.Empty, dsc & String.Empty) Then _
                                 .SetValue("Texto", dsc)
 
                     End Select
@@ -272,7 +272,7 @@ Partial Public Class MntoEmpresa
 
                     ' The same rule applies here: null becomes "", and the value is written
                     ' only on a real change.
-                    If .Value("DescIncidencia") & String.Empty <> dsc & String.Empty Then _
+                    If Not String.Equals(.Value("DescIncidencia") & String.Empty, dsc & String.Empty) Then _
                         .SetValue("DescIncidencia", dsc)
 
             End Select
