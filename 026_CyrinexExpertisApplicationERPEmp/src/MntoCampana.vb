@@ -33,7 +33,7 @@ Public Class MntoCampana
         Dim _Text As String = General.AbrirFormObservaciones(txtObservaciones.Text & String.Empty, False, lblObservaciones.Text)
         ' Appending String.Empty turns Nothing into "", so a null notes field and an empty dialog
         ' result do not count as a change. The text is assigned only when it differs.
-        If txtObservaciones.Text & String.Empty <> _Text Then
+        If Not String.Equals(txtObservaciones.Text & String.Empty, _Text & String.Empty) Then
             txtObservaciones.Text = _Text
         End If
     End Sub
@@ -111,7 +111,7 @@ Public Class MntoCampana
                                 ' Only the Texto and Segmentacion columns open the notes dialog,
                                 ' which is read-only when the form is.
                                 Dim _Text As String = General.AbrirFormObservaciones(.Value(c.Key) & String.Empty, Me.ReadOnlyControls, c.Caption)
-                                If .Value(c.Key) & String.Empty <> _Text Then
+                                If Not String.Equals(.Value(c.Key) & String.Empty, _Text & String.Empty) Then
                                     .SetValue(c.Key, _Text)
                                 End If
                         End Select
