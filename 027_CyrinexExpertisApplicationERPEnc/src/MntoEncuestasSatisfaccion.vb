@@ -231,7 +231,7 @@ Public Class MntoEncuestasSatisfaccion
                         Case "AbrirTexto"
                             ' Unlike Objetivo, the answer text opens editable.
                             ObservacionesModificadas = AbrirObservaciones(CStr(.GetValue("Texto") & String.Empty), grColumna.Caption, False)
-                            If .GetValue("Texto") & String.Empty <> ObservacionesModificadas Then
+                            If Not String.Equals(.GetValue("Texto") & String.Empty, ObservacionesModificadas & String.Empty) Then
                                 .SetValue("Texto", ObservacionesModificadas)
                             End If
                     End Select
