@@ -80,4 +80,24 @@
             Pantallas.Cerrar()
         End Try
     End Sub
+    ' A campaign's notes edited only in letter case are written back: the comparison is ordinal
+    ' despite the file's Option Compare Text (issue 87).
+    <Test()> Public Sub LasNotasCambiadasSoloEnMayusculasSeGuardan()
+        Try
+            Dim campana As SimpleMnto = DirectCast(Pantallas.Abrir("CAMPANA"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() campana.NavigateToPrimaryKey(New Object() {"PRIM25"}))
+            Dim notas As System.Windows.Forms.Control = Pantallas.Control(Of System.Windows.Forms.Control)(campana, "txtObservaciones")
+            notas.Text = "nota de campaña"
+            DialogosEmpresa.Limpiar(DialogResult.OK, Sub(f As Form)
+                                                         Dim texto As System.Windows.Forms.Control = Pantallas.Control(Of System.Windows.Forms.Control)(f, "TextBox")
+                                                         texto.Text = "NOTA DE CAMPAÑA"
+                                                         Pantallas.Control(Of System.Windows.Forms.Button)(f, "ButtonOK").PerformClick()
+                                                     End Sub)
+            Pantallas.Control(Of System.Windows.Forms.Button)(campana, "btnComentarios").PerformClick()
+            Assert.AreEqual("NOTA DE CAMPAÑA", notas.Text)
+        Finally
+            DialogosEmpresa.Limpiar()
+            Pantallas.Cerrar()
+        End Try
+    End Sub
 End Class
