@@ -119,6 +119,7 @@ Public Module General
         ' DialogResult is not checked, so the returned text is whatever Texto holds after the
         ' dialog closes.
         frm.ShowDialog()
+        frm.Dispose()
 
         Return frm.Texto
     End Function
