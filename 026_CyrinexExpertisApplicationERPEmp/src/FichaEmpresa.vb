@@ -31,6 +31,7 @@ Partial Public Class FichaEmpresa
             f.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Empresa
             ' ShowDialog is modal, so the handler waits here until the card is closed.
             f.ShowDialog()
+            f.Dispose()
         End If
     End Sub
 End Class
