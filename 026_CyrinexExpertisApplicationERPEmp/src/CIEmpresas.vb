@@ -196,6 +196,7 @@ Public Class CIEmpresas
                                 frmFicha.IDEmpresa = .GetValue("IDEmpresa")
                                 frmFicha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Empresa
                                 frmFicha.ShowDialog()
+                                frmFicha.Dispose()
                             End If
                         Case "Texto"
                             ' Appending String.Empty makes a missing note pass as an empty
@@ -229,6 +230,7 @@ Public Class CIEmpresas
                                 frmFicha.IDEmpresa = .GetValue("IDEmpresa")
                                 frmFicha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Empresa
                                 frmFicha.ShowDialog()
+                                frmFicha.Dispose()
                             End If
                         Case "Texto"
                             Dim strObserv As String = General.AbrirFormObservaciones(.Value("Texto") & String.Empty, True, Nothing)
