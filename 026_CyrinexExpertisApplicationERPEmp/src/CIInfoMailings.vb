@@ -88,6 +88,7 @@ Public Class CIInfoMailings
                             frmFicha.IDActividad = grd.GetValue("IDActividad")
                             frmFicha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Actividad
                             frmFicha.ShowDialog()
+                            frmFicha.Dispose()
                         End If
                     Case "IDPersona"
                         If Length(grd.GetValue("IDPersona")) > 0 Then
@@ -96,6 +97,7 @@ Public Class CIInfoMailings
                                 frmFicha.IDPersona = grd.GetValue("IDPersona")
                                 frmFicha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Contacto
                                 frmFicha.ShowDialog()
+                                frmFicha.Dispose()
                             End If
                         End If
                     Case "VerInfoMail"
