@@ -119,6 +119,7 @@ Public Class CIVisitasEmpresa
                                 Ficha.IDActividad = .GetValue("IDActividad")
                                 Ficha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Actividad
                                 Ficha.ShowDialog()
+                                Ficha.Dispose()
                             End If
                         Case "Texto"
                             Dim str As String = AbrirFormObservaciones(.Value("Texto") & String.Empty, True, Nothing)
@@ -135,6 +136,7 @@ Public Class CIVisitasEmpresa
                                 Ficha.IDEmpresa = .GetValue("IDEmpresa")
                                 Ficha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Empresa
                                 Ficha.ShowDialog()
+                                Ficha.Dispose()
                             End If
                         Case "IconoContacto"
                             ' The contact card opens only when the row has both a contact and an
@@ -144,6 +146,7 @@ Public Class CIVisitasEmpresa
                                 Ficha.IDPersona = .GetValue("IDPersona")
                                 Ficha.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Contacto
                                 Ficha.ShowDialog()
+                                Ficha.Dispose()
                             End If
                     End Select
                 End If
