@@ -199,6 +199,7 @@ Partial Public Class MntoEmpresa
                                 oFrmFichaEmpresa.IDPersona = .GetValue("IDPersona")
                                 oFrmFichaEmpresa.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Contacto
                                 oFrmFichaEmpresa.ShowDialog()
+                                oFrmFichaEmpresa.Dispose()
                             End If
                         Case "Texto"
                             Dim sResul As String = AbrirFormObservaciones(.Value("Texto") & String.Empty, False)
@@ -246,6 +247,7 @@ Partial Public Class MntoEmpresa
                                 oFrmFichaEmpresa.IDActividad = .GetValue("IDActividad")
                                 oFrmFichaEmpresa.TipoFicha = FrmFichaEmpresa.enumTipoFicha.Actividad
                                 oFrmFichaEmpresa.ShowDialog()
+                                oFrmFichaEmpresa.Dispose()
                             End If
                         Case "Texto"
                             Dim sResul As String = AbrirFormObservaciones(.Value("Texto") & String.Empty, False)
