@@ -448,6 +448,29 @@
     End Sub
 
     ''' <summary>
+    ''' "Dar Baja parcial" of INM-EL1, never depreciated, with a write-off of 100 today: the dialog refuses it
+    ''' until the element is depreciated (issue 87).
+    ''' </summary>
+    <Test()> Public Sub UnaBajaParcialDeUnElementoSinAmortizarSeNiega()
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Using f As New Global.Cyrinex.Expertis.Application.ERP.Inmovilizado.frmBajaParcial
+            Dim datos As New Global.Cyrinex.Expertis.Application.ERP.Inmovilizado.frmBajaParcial.DataBajaParcial
+            datos.FilaActual = New ElementoAmortizable().SelOnPrimaryKey("INM-EL1").Rows(0)
+            f.DatosBaja = datos
+            f.GetType().GetMethod("LoadForm", flags).Invoke(f, Nothing)
+            Ayudas.Valor(f, "NtbVCRbaja", 100)
+            f.GetType().GetMethod("ValidarCantidadBaja", flags).Invoke(f, Nothing)
+            Ayudas.Valor(f, "ClbFechaBaja", Today)
+            f.GetType().GetMethod("ClbFechaBaja_Validated", flags).Invoke(f, New Object() {f, EventArgs.Empty})
+            Ayudas.Valor(f, "AdvEjercicio", Today.Year.ToString())
+            Dim ok As Boolean = True
+            Dim textos As List(Of String) = Ayudas.Responder(Sub() ok = CBool(f.GetType().GetMethod("VerificarDatos", flags).Invoke(f, Nothing)), DialogResult.OK)
+            Assert.IsFalse(ok)
+            CollectionAssert.AreEqual({"Antes de dar de baja, se debe amortizar el elemento"}, textos)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' An element made from invoice lines in INVFACCOMPRA to replace INM-EL4 (frmElementos' row with the
     ''' element it replaces, its write-off date and year): the screen posts the write-off of INM-EL4 in
     ''' CISIMUCONT, warning that the entry may need the asset's lines completed; Aceptar writes it.
@@ -480,6 +503,28 @@
             dt.Rows(0)("Baja") = False : dt.Rows(0)("FechaBaja") = DBNull.Value : dt.Rows(0)("IdEjercicioBaja") = DBNull.Value
             ea.Update(dt)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Two elements made in INVFACCOMPRA to replace INM-EL4 and INM-EL5, both written off today: the
+    ''' write-off of both opens in CISIMUCONT on that date (issue 87).
+    ''' </summary>
+    <Test()> Public Sub DosElementosQueSustituyenAOtrosAbrenLaBajaDeAmbos()
+        Dim form As CIMnto = Consulta("INVFACCOMPRA")
+        Dim elementos As New DataTable
+        For Each c As String In New String() {"IDElemento", "IDElementoOrigen", "IDEjercicioBaja"}
+            elementos.Columns.Add(c, GetType(String))
+        Next
+        elementos.Columns.Add("FechaBaja", GetType(Date))
+        elementos.Rows.Add("INM-NUEVO1", "INM-EL4", Today.Year.ToString(), Today)
+        elementos.Rows.Add("INM-NUEVO2", "INM-EL5", Today.Year.ToString(), Today)
+        Dim textos As List(Of String) = Ayudas.Responder(Sub() CallByName(form, "AccionBajaInmaterial", CallType.Method, elementos), DialogResult.OK)
+        Assert.IsTrue(textos.All(Function(t) t.StartsWith("El asiento contable quedará incompleto")), String.Join(" | ", textos))
+        Dim simulacion As Form = ShellSession.Shell.MdiChildren.LastOrDefault(Function(c) c.GetType().Name = "CISimulacionCont")
+        Assert.IsNotNull(simulacion)
+        Dim asiento As DataTable = CType(Pantallas.Campo(Of GridEX)(simulacion, "Grid").DataSource, DataTable)
+        Assert.AreEqual(10800.0, CDbl(asiento.Compute("SUM(ImpHaberA)", "IDCContable = '213000001'")), 0.001)
+        Assert.AreEqual(Today, CDate(asiento.Rows(0)("FechaApunte")).Date)
     End Sub
 
     ''' <summary>
