@@ -311,6 +311,7 @@ Public Class CIIVACompraLineas
     Private Sub ImprimirInforme()
         Try
             Dim frmInf As New frmInforme
+            Try
             frmInf.Lineas = True
             frmInf.Intracom = False
             frmInf.FormOrigen = frmInforme.FormularioOrigen.IVACompraLineas
@@ -350,7 +351,9 @@ Public Class CIIVACompraLineas
                 Informe.Filter.Add(Filtro)
                 ExpertisApp.OpenReport(Informe)
             End If
-            frmInf.Dispose()
+            Finally
+                frmInf.Dispose()
+            End Try
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
