@@ -389,11 +389,12 @@ Public Class CIIVACompraLineaIntracom
                 ExpertisApp.OpenReport(rptIVAComp)
             End If
 
-            ' The options dialog is disposed whether it was accepted or cancelled.
-            frmOpcionesInforme.Dispose()
+            ' The options dialog is disposed in the Finally block, on every path.
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If Not frmOpcionesInforme Is Nothing Then frmOpcionesInforme.Dispose()
         End Try
     End Sub
 
