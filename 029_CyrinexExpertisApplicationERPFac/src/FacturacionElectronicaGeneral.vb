@@ -512,7 +512,7 @@ Public Class FacturacionElectronicaGeneral
                     Dim directoryNewFormat = newElement.ExtraInfo.Substring(0, newElement.ExtraInfo.LastIndexOf("\"))
 
                     'Borramos el fichero de seguridad de la carpeta Pendientes
-                    Dim ficheroSeguridad As New FileInfo(Directory.GetFiles(directoryNewFormat, (GetFormattedDate(fechaFacturaEnviada) & "_" & nFacturaEnviada & "*" & ".direc"))(0))
+                    Dim ficheroSeguridad As New FileInfo(Directory.GetFiles(directoryNewFormat, (GetFormattedDate(fechaFacturaEnviada) & "_" & nFacturaEnviada & "_*" & ".direc"))(0))
                     Dim nombreFichero As String = ficheroSeguridad.Name
                     ficheroSeguridad.Delete()
 
