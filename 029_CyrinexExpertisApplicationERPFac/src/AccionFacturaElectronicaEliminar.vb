@@ -232,7 +232,7 @@ Public Class AccionFacturaElectronicaEliminar
 
         Dim ficheros As String(), fichero As String
 
-        ficheros = System.IO.Directory.GetFiles(pathPendientesFecha, nombreFichero & "*.direc")
+        ficheros = System.IO.Directory.GetFiles(pathPendientesFecha, nombreFichero & "_*.direc")
         For Each fichero In ficheros
             ' Accepts a match only if the full path begins exactly with the directory plus the
             ' base name. Only the first such file is deleted.
@@ -248,7 +248,7 @@ Public Class AccionFacturaElectronicaEliminar
 
         Dim ficheros As String(), fichero As String
 
-        ficheros = System.IO.Directory.GetFiles(pathPendientesFecha, nombreFichero & "*.serie")
+        ficheros = System.IO.Directory.GetFiles(pathPendientesFecha, nombreFichero & "_*.serie")
         For Each fichero In ficheros
             If Left(fichero, pathPendientesFecha.Length + nombreFichero.Length) = pathPendientesFecha & nombreFichero Then
                 EliminarFicheroRuta(fichero)
