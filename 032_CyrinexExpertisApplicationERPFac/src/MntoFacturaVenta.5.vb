@@ -213,6 +213,7 @@ Partial Public Class MntoFacturaVenta
         frmTexto.SoloLectura = False
         frmTexto.Texto = strTexto
         frmTexto.ShowDialog()
+        frmTexto.Dispose()
     End Sub
 
     Private Sub jngLineaFactura_ColumnsFormatted() Handles jngLineaFactura.ColumnsFormatted
@@ -226,12 +227,12 @@ Partial Public Class MntoFacturaVenta
         If e.KeyCode = Windows.Forms.Keys.F4 Then
             Dim g As Grid = Me.jngLineaFactura
             Select Case g.Col
-                Case g.Columns("NumOferta").Position
+                Case g.Columns("NumOferta").Index
                     'Muestro la pantalla de Oferta comercial asociada a la venta
                     Me.sctOfertaComercial.Open()
 
-                Case g.Columns("SeguimientoTarifa").Position
-                    Me.CargarSeguimientoTarifa(g.Value(g.Columns("SeguimientoTarifa").Position) & String.Empty, g.Columns("SeguimientoTarifa").Caption)
+                Case g.Columns("SeguimientoTarifa").Index
+                    Me.CargarSeguimientoTarifa(g.Value("SeguimientoTarifa") & String.Empty, g.Columns("SeguimientoTarifa").Caption)
 
             End Select
         End If
