@@ -186,6 +186,12 @@
         Assert.IsTrue(dt.Rows(0).IsNull("DirecCorreoPDF"))
     End Sub
 
+    ''' <summary>The check of a certificate passes a valid one and names the fault of one without its private key.</summary>
+    <Test()> Public Sub VerificarCertificado_SoloPasaElValido()
+        Assert.AreEqual(String.Empty, FacturacionElectronicaGeneral.VerificarCertificado(Certificado(), False))
+        StringAssert.Contains("NoPrivateKey", FacturacionElectronicaGeneral.VerificarCertificado(New X509Certificate2(Certificado().Export(X509ContentType.Cert)), False))
+    End Sub
+
     ''' <summary>A certificate without its private key can't sign: the PDF is left unsigned and the reason comes back.</summary>
     <Test()> Public Sub FirmarPdf_SinClavePrivadaNoFirma()
         Dim dir As String = Path.Combine(Carpeta, "SinClave")

@@ -87,6 +87,17 @@
         Assert.AreEqual(1, New FacturaVentaCabecera().SelOnPrimaryKey(IDFacturaContabilizada).Rows.Count)
     End Sub
 
+    ''' <summary>On the invoice not posted, an ordinary line's price opens for typing in the lines grid.</summary>
+    <Test()> Public Sub UnaLineaDeUnaFacturaSinContabilizarSeEdita()
+        Dim form As SimpleMnto = Factura(IDFactura)
+        Dim grid As Grid = Lineas(form)
+        grid.Row = Pantallas.Fila(grid, "IDLineaFactura", "320011")
+        grid.CurrentColumn = grid.RootTable.Columns("Precio")
+        grid.EditMode = Janus.Windows.GridEX.EditMode.EditOn
+        Application.DoEvents()
+        Assert.IsNotNull(grid.EditTextBox, "the price of the line did not open for editing")
+    End Sub
+
     <Test()> Public Sub LaLineaCalculaSuImporteConSusDescuentosAlCambioDeLaCabecera()
         Dim dt As DataTable = New FacturaVentaLinea().AddNew()
         Dim lin As DataRow = dt.NewRow()
