@@ -1231,9 +1231,9 @@ Public Class FacturacionElectronica
                 For Each Rw As DataRow In Data.Select
 
                     SigData.FicheroFirmarOrigen = CStr(Rw(StrCampoFichero))
-                    ' String.Replace is case-sensitive and replaces every ".pdf". For example,
-                    ' "F.pdf" becomes "F_S.pdf".
-                    SigData.FicheroFirmarDestino = CStr(Rw(StrCampoFichero)).Replace(".pdf", "_S.pdf")
+                    ' The replace ignores case and replaces every ".pdf". For example,
+                    ' "F.PDF" becomes "F_S.pdf".
+                    SigData.FicheroFirmarDestino = Replace(CStr(Rw(StrCampoFichero)), ".pdf", "_S.pdf", 1, -1, CompareMethod.Text)
 
                     Dim FIrmar As String = FirmarPDFs(SigData, CertColl.Item(0))
 
@@ -1293,7 +1293,7 @@ Public Class FacturacionElectronica
         For Each Fichero As String In Files
 
             SigData.FicheroFirmarOrigen = Fichero
-            SigData.FicheroFirmarDestino = Fichero.Replace(".pdf", "_S.pdf")
+            SigData.FicheroFirmarDestino = Replace(Fichero, ".pdf", "_S.pdf", 1, -1, CompareMethod.Text)
 
             ' FirmarPDF chooses the certificate on every call. With no saved serial number,
             ' the selection dialog appears once per file.
