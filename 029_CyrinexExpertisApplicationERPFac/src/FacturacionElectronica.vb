@@ -812,8 +812,9 @@ Public Class FacturacionElectronica
             Else
                 ' Find with validOnly False also returns certificates that would not pass
                 ' validation; VerificarCertificado decides. A serial number no longer in the
-                ' store gives an empty collection and the "no firma digital" error below.
+                ' store gives an empty collection, and the user is asked to pick one instead.
                 CertColl = store.Certificates.Find(X509FindType.FindBySerialNumber, StoreCert, False)
+                If CertColl.Count = 0 Then CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
             End If
 
             If Not CertColl Is Nothing AndAlso CertColl.Count > 0 Then
@@ -1213,9 +1214,10 @@ Public Class FacturacionElectronica
             CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
         Else
             ' validOnly False returns any certificate with this serial number; verification
-            ' happens below. An unknown serial number gives an empty collection and the
-            ' exception at the end.
+            ' happens below. An unknown serial number gives an empty collection, and the user
+            ' is asked to pick one instead.
             CertColl = store.Certificates.Find(X509FindType.FindBySerialNumber, StoreCert, False)
+            If CertColl.Count = 0 Then CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
         End If
 
         If Not CertColl Is Nothing AndAlso CertColl.Count > 0 Then
@@ -1343,6 +1345,7 @@ Public Class FacturacionElectronica
                 CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
             Else
                 CertColl = store.Certificates.Find(X509FindType.FindBySerialNumber, StoreCert, False)
+                If CertColl.Count = 0 Then CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
             End If
 
             If Not CertColl Is Nothing AndAlso CertColl.Count > 0 Then
@@ -1569,6 +1572,7 @@ Public Class FacturacionElectronica
                 CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
             Else
                 CertColl = store.Certificates.Find(X509FindType.FindBySerialNumber, StoreCert, False)
+                If CertColl.Count = 0 Then CertColl = X509Certificate2UI.SelectFromCollection(store.Certificates, "Certificados Instalados", "Seleccione un Certificado", X509SelectionFlag.SingleSelection)
             End If
 
             If Not CertColl Is Nothing AndAlso CertColl.Count > 0 Then
