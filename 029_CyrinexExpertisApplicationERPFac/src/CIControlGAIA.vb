@@ -312,13 +312,14 @@ Public Class CIControlGAIA
                 If (IntNumNoPdf > 0 AndAlso RutaFicherosPrincipal.Length = 0) OrElse _
                    (IntNumNoUBL20 > 0 AndAlso RutaFicherosAdjuntos.Length = 0) OrElse _
                    (IntNumNoQ43 > 0 AndAlso RutaFicherosObligados.Length = 0) Then
-                    Dim FrmPathDescarga As New frmRutaDescargaFicheros
+                    Using FrmPathDescarga As New frmRutaDescargaFicheros
                     If FrmPathDescarga.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                         StrPathFicheros = FrmPathDescarga.PathFicheros
                     Else
                         'Si el usuario no ha definido ningun directorio donde descargar los ficheros de estos tipos Abandonamos el proceso.
                         Exit Sub
                     End If
+                    End Using
                 End If
 
 
