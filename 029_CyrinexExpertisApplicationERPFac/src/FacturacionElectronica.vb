@@ -653,14 +653,15 @@ Public Class FacturacionElectronica
                     Dim IntCountTry As Integer = 5
 
                     ' A move that throws is swallowed and retried. Success is judged only by
-                    ' the destination existing. Up to 5 attempts 1.5 s apart, about 7.5 s in
+                    ' the move itself. Up to 5 attempts 1.5 s apart, about 7.5 s in
                     ' all, before an error is logged.
                     Do While IntCountTry > 0 And Not BlnFileMoved
                         Try
                             File.Move(CType(Element.ExtraInfo, String), StrFicheroDest)
+                            BlnFileMoved = True
                         Catch exFile As Exception
                         End Try
-                        If File.Exists(StrFicheroDest) Then
+                        If BlnFileMoved Then
                             BlnFileMoved = True
                         Else
                             Thread.Sleep(1500)
@@ -736,9 +737,10 @@ Public Class FacturacionElectronica
                     Do While IntCountTry > 0 And Not BlnFileMoved
                         Try
                             File.Move(CType(Element.ExtraInfo, String), StrFicheroDest)
+                            BlnFileMoved = True
                         Catch exFile As Exception
                         End Try
-                        If File.Exists(StrFicheroDest) Then
+                        If BlnFileMoved Then
                             BlnFileMoved = True
                         Else
                             Thread.Sleep(1500)
