@@ -192,12 +192,12 @@ Public Class CIFactElect
                 Dim dsEmpresa As DataTable = ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf DatosEmpresa.FilterSinLogos, Nothing)
 
                 ' The dialog is prefilled from the first checked row only. The last argument is
-                ' True only for a single invoice. "& String.Empty" turns a DBNull customer name
-                ' into an empty string.
+                ' True only for a single invoice. "& String.Empty" turns a DBNull customer name or
+                ' address into an empty string.
                 Dim frm As frmSendMail = FacturacionElectronicaGeneral.GetEmailConfig(smtpInfo, True, _
                                                                                      dtFacturas.Rows(0)("Factura"), _
                                                                                      dtFacturas.Rows(0)("RazonSocial") & String.Empty, _
-                                                                                     dtFacturas.Rows(0)("DirecElec"), _
+                                                                                     dtFacturas.Rows(0)("DirecElec") & String.Empty, _
                                                                                      dsEmpresa, _
                                                                                      dtFacturas.Rows.Count = 1)
                 ' Cancelling either dialog returns before anything is sent and leaves the checks
@@ -215,7 +215,7 @@ Public Class CIFactElect
                     ' emails starts empty, so UBound is -1 and the first ReDim creates index 0.
                     ReDim Preserve emails(UBound(emails) + 1)
                     emails(UBound(emails)) = New EmailInfo
-                    emails(UBound(emails)).Email = dr("DirecElec")
+                    emails(UBound(emails)).Email = Nz(dr("DirecElec"), String.Empty)
                     emails(UBound(emails)).Asunto = frm.Asunto
 
                     ' With several invoices, each mail gets its own subject built from the
