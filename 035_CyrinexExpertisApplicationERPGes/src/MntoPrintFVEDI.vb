@@ -160,9 +160,8 @@ Public Class MntoPrintFVEDI
                                             sw.Write(DrDatos("Linea") & "/")
                                         Case enumFichDelimFila.RetornoCRLF
                                             sw.Write(DrDatos("Linea") & Chr(13) & Chr(10))
-                                        ' Retorno is written as CR+LF, the same as RetornoCRLF.
                                         Case enumFichDelimFila.Retorno
-                                            sw.Write(DrDatos("Linea") & Chr(13) & Chr(10))
+                                            sw.Write(DrDatos("Linea") & Chr(13))
                                         Case enumFichDelimFila.RetornoLF
                                             sw.Write(DrDatos("Linea") & Chr(10))
                                         Case enumFichDelimFila.PuntoYComa
