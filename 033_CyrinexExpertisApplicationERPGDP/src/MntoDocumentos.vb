@@ -356,6 +356,7 @@ Public Class MntoDocumentos
         If dlgOrigen.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtURL.Text = dlgOrigen.FileName
         End If
+        dlgOrigen.Dispose()
         ' Runs even when the dialog is cancelled, so the date always matches the current path.
         GetFechaDocumento()
     End Sub
@@ -369,6 +370,7 @@ Public Class MntoDocumentos
         If dlgOrigen.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtURLDestino.Text = dlgOrigen.SelectedPath
         End If
+        dlgOrigen.Dispose()
     End Sub
 
     Private Sub TabDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabDocumento.Click
