@@ -256,6 +256,7 @@ Public Class FrmAltaDocumento
         If po_Dialog.ShowDialog() = DialogResult.OK Then
             txtURL.Text = po_Dialog.FileName
         End If
+        po_Dialog.Dispose()
 
     End Sub
 
@@ -266,6 +267,7 @@ Public Class FrmAltaDocumento
         If po_Dialog.ShowDialog() = DialogResult.OK Then
             txtURLDestino.Text = po_Dialog.SelectedPath
         End If
+        po_Dialog.Dispose()
 
     End Sub
     Private Sub GridPropiedades_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles GridPropiedades.EditingCell
