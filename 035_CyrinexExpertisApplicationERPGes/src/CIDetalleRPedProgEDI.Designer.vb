@@ -707,8 +707,8 @@ Partial Class CIDetalleRPedProgEDI
         '
         'TabPagepicAlbaranes
         '
-        Me.TabPagepicAlbaranes.Controls.Add(Me.Panel1)
         Me.TabPagepicAlbaranes.Controls.Add(Me.jsGridAlbaranes)
+        Me.TabPagepicAlbaranes.Controls.Add(Me.Panel1)
         Me.TabPagepicAlbaranes.Location = New System.Drawing.Point(1, 21)
         Me.TabPagepicAlbaranes.Name = "TabPagepicAlbaranes"
         Me.TabPagepicAlbaranes.Size = New System.Drawing.Size(862, 438)
