@@ -22,7 +22,7 @@
 
     <OneTimeTearDown()> Public Sub Cerrar()
         Try
-            Sql("UPDATE tbFacturaVentaCabecera SET DirecFacturaPDF = NULL, DirecCorreoPDF = NULL WHERE IDFactura = " & IDFactura)
+            Sql("UPDATE tbFacturaVentaCabecera SET DirecFacturaPDF = NULL, DirecCorreoPDF = NULL, DirecFacturaXML = NULL WHERE IDFactura = " & IDFactura)
             Sql("UPDATE tbMaestroCliente SET FacturaElectronica = 0, Email = NULL WHERE IDCliente = 'V032CLI'")
             If Directory.Exists(Carpeta) Then Directory.Delete(Carpeta, True)
         Finally
@@ -58,6 +58,28 @@
         Dim dt As DataTable = New FacturaVentaCabecera().SelOnPrimaryKey(IDFactura)
         Assert.IsTrue(dt.Rows(0).IsNull("DirecFacturaPDF"))
         Assert.IsTrue(dt.Rows(0).IsNull("DirecCorreoPDF"))
+    End Sub
+
+    ''' <summary>
+    ''' An invoice with only its Facturae XML: removing its electronic invoice deletes the XML file and
+    ''' clears its path (issue 87).
+    ''' </summary>
+    <Test()> Public Sub ImpresionFacturas_QuitaLaFacturaElectronicaXML()
+        Dim fichero As String = Path.Combine(Carpeta, "10042026_FV032-0002.xml")
+        File.WriteAllText(fichero, "<Facturae/>")
+        Dim cabecera As New FacturaVentaCabecera
+        Dim dt As DataTable = cabecera.SelOnPrimaryKey(IDFactura)
+        dt.Rows(0)("DirecFacturaXML") = fichero
+        cabecera.Update(dt)
+
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("MNTPRINTFV"), CIMnto)
+        Pantallas.SinMensajes(Sub() form.Execute())
+        form.Grid.CheckRecord(Pantallas.Fila(form.Grid, "NFactura", "FV032-0002"))
+        Dim textos As List(Of String) = Pantallas.Accion(form, "Quitar Factura Electrónica",
+                                                         Function(f As Form, t As String) If(t.StartsWith("¿"), DialogResult.Yes, DialogResult.OK))
+        StringAssert.Contains("Proceso Completado", String.Join(" | ", textos))
+        Assert.IsFalse(File.Exists(fichero))
+        Assert.IsTrue(New FacturaVentaCabecera().SelOnPrimaryKey(IDFactura).Rows(0).IsNull("DirecFacturaXML"))
     End Sub
 
     ''' <summary>

@@ -206,6 +206,37 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
         End Try
     End Sub
 
+    ' The invoice's EDI file of a model whose rows end in a carriage return only (Retorno): each line
+    ' ends in a lone CR (issue 87).
+    <Test()> Public Sub UnaFacturaEDIConRetornoTerminaSusLineasEnCR()
+        Dim modelo As New FicherosModelo
+        Dim dtm As DataTable = modelo.SelOnPrimaryKey("FVEDI")
+        dtm.Rows(0)("IDDelFila") = enumFichDelimFila.Retorno
+        modelo.Update(dtm)
+        Directorios(3, carpeta, Nothing)
+        Try
+            Dim form As CIMnto = DirectCast(Pantallas.Abrir("PRINTFVEDI"), CIMnto)
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxEDIFormato").Value = "EDI01"
+            form.Execute()
+            Pantallas.Marcar(form, "NFactura", "FV208-1")
+            CollectionAssert.Contains(Pantallas.Accion(form, "Generar fichero EDI", Function(f As Form, t As String) DialogResult.OK), "Proceso finalizado.")
+
+            Dim texto As String = File.ReadAllText(Path.Combine(carpeta, "FVEDI.txt"))
+            StringAssert.StartsWith("FACFV208-1", texto)
+            StringAssert.Contains(vbCr & "LINEDI-ART", texto)
+            Assert.IsFalse(texto.Contains(vbLf))
+        Finally
+            dtm = modelo.SelOnPrimaryKey("FVEDI")
+            dtm.Rows(0)("IDDelFila") = enumFichDelimFila.CRLF
+            modelo.Update(dtm)
+            Dim bo As New FacturaVentaCabecera
+            Dim dt As DataTable = bo.SelOnPrimaryKey(208001)
+            dt.Rows(0)("GeneradoFichero") = False
+            bo.Update(dt)
+            Directorios(3, "EDI/Salida", Nothing)
+        End Try
+    End Sub
+
     ' An EDI order of a delivery programme (linked to it by the customer's programme number),
     ' integrated from its detail screen: its line becomes a line of the programme (article,
     ' quantity, price and delivery date of the order), and the EDI order is gone.
