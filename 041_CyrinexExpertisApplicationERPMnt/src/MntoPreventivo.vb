@@ -136,12 +136,12 @@ Public Class MntoPreventivo : Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
 
     Private Sub MntoPreventivo_RecordUpdating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.RecordUpdating
         ' The coefficient check only runs when a route is set, and an empty asset grid passes. The
-        ' comparison is exact on a Double sum, so three rows of 33.33 (99.99) block the save while
+        ' sum is compared as a Decimal, so three rows of 33.33 (99.99) block the save while
         ' 33.33, 33.33 and 33.34 pass.
         If Length(Me.AdvRutaOT.Value) > 0 Then
             ' Comprobar que la suma de todos los coeficientes de los activos sea 100
-            If Me.GridActivos.RowCount > 0 AndAlso Not (Me.GridActivos.GetTotal(Me.GridActivos.Columns("Coeficiente"), _
-               Janus.Windows.GridEX.AggregateFunction.Sum) = 100) Then
+            If Me.GridActivos.RowCount > 0 AndAlso Not (CDec(Me.GridActivos.GetTotal(Me.GridActivos.Columns("Coeficiente"), _
+               Janus.Windows.GridEX.AggregateFunction.Sum)) = 100) Then
                 ' el listado de activos tiene que estar completo, a menos que no hayan activos
                 ExpertisApp.GenerateMessage("La suma de todos los valores del coeficiente de Activos afectados debe ser 100.", _
                  MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -353,7 +353,7 @@ Public Class MntoPreventivo : Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
                                     ' replaced with DBNull.
                                     If Length(.Value("TipoPeriodo")) = 0 And dlgfrm.TipoPeriodo <> -1 Then
                                         .SetValue("TipoPeriodo", dlgfrm.TipoPeriodo)
-                                    ElseIf .Value("TipoPeriodo") <> dlgfrm.TipoPeriodo Then
+                                    ElseIf Length(.Value("TipoPeriodo")) > 0 AndAlso .Value("TipoPeriodo") <> dlgfrm.TipoPeriodo Then
                                         If dlgfrm.TipoPeriodo <> -1 Then
                                             .SetValue("TipoPeriodo", dlgfrm.TipoPeriodo)
                                         Else
@@ -398,6 +398,7 @@ Public Class MntoPreventivo : Inherits Cyrinex.Expertis.Engine.UI.SimpleMnto
                                         .SetValue("IDOT", DBNull.Value)
                                     End If
                                 End If
+                                dlgfrm.Dispose()
                         End Select
                     End If
                 End If
