@@ -110,6 +110,7 @@ Public Class CIOTControlMaterial
                     ExecuteQuery.InvokeOnClick()
                     lngScriptErr.ShowDialog()
                 End If
+                lngScriptErr.Dispose()
 
             End With
 
