@@ -60,7 +60,7 @@ Partial Public Class CIControlCaja
     Me.NtbSaldoInicialCaja.Value = Me.IntCajaIni
 
     Dim oUsuarioCentro As New UsuarioCentroGestion.UsuarioCentroGestionInfo
-    ExpertisApp.ExecuteTask(Of UsuarioCentroGestion.UsuarioCentroGestionInfo, UsuarioCentroGestion.UsuarioCentroGestionInfo)(AddressOf UsuarioCentroGestion.ObtenerUsuarioCentroGestion, oUsuarioCentro)
+    oUsuarioCentro = ExpertisApp.ExecuteTask(Of UsuarioCentroGestion.UsuarioCentroGestionInfo, UsuarioCentroGestion.UsuarioCentroGestionInfo)(AddressOf UsuarioCentroGestion.ObtenerUsuarioCentroGestion, oUsuarioCentro)
 
     Dim dtCG As DataTable
     Dim dtBcoProp As DataTable
