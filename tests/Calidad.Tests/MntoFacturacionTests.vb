@@ -73,6 +73,19 @@ Partial Public Class MntoMaestroTests
         End Try
     End Sub
 
+    ''' <summary>Opened for one order (the IDOT parameter), the invoicing screen lists that order's lines.</summary>
+    <Test()> Public Sub CIFacturacionVentaOTAbiertaParaUnaOrdenListaSusLineas()
+        Dim ht As New Hashtable
+        ht.Add("IDOT", 410002)
+        Dim form As CIMnto = DirectCast(ExpertisApp.OpenForm("CIGENFV", , ht), CIMnto)
+        Application.DoEvents()
+        Try
+            CollectionAssert.AreEquivalent(New String() {"410011", "410012"}, Campo(form.Grid, "IDMntoOTControl"), String.Join(" / ", Dialogos))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Invoicing one of the order's two lines leaves the order partly invoiced; proposing that line
     ''' again gives no invoice but an error in the log.

@@ -328,6 +328,20 @@
         End Try
     End Sub
 
+    ''' <summary>The asset state dialog opens for an asset that has no state, its state box blank.</summary>
+    <Test()> Public Sub ElDialogoDeEstadoSeAbreParaUnActivoSinEstado()
+        Using frm As New Cyrinex.Expertis.Application.ERP.MntoMaestro.frmSelecEstadoActivo
+            frm.IDActivo = "V139-A1"
+            Try
+                frm.GetType().GetMethod("frmSelecEstadoActivo_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {frm, EventArgs.Empty})
+            Catch ex As Reflection.TargetInvocationException
+                Throw ex.InnerException
+            End Try
+            Assert.AreEqual("Grúa torre 1", Control(Of Control)(frm, "TxtActivoActual").Text)
+            Assert.AreEqual("", Control(Of Control)(frm, "TxtEstadoActivo").Text)
+        End Using
+    End Sub
+
     <Test()> Public Sub ElPrecioDeLaHoraDeUnOperarioEsElDeSuCategoriaALaFecha()
         Dim datos As New Cyrinex.Expertis.Business.General.HoraCategoria.DatosPrecioHoraCatOper("OF1", "E", New Date(2026, 3, 1), "X")
         Assert.AreEqual(35.0, ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.General.HoraCategoria.DatosPrecioHoraCatOper, Double)(AddressOf Cyrinex.Expertis.Business.General.HoraCategoria.ObtenerPrecioHoraCategoriaOperario, datos))
