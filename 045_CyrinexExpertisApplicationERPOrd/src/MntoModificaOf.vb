@@ -49,7 +49,8 @@ Public Class MntoModificaOf
         dtAux = New DataTable
         '' obtención del plazo del artículo
         dtAux = objArt.Filter(New FilterItem("IdArticulo", FilterOperator.Equal, IDArticulo))
-        ' The article must exist, because an empty result makes Rows(0) throw.
+        ' Without the article or its lead time the start date is returned as the end date.
+        If dtAux Is Nothing OrElse dtAux.Rows.Count = 0 OrElse IsDBNull(dtAux.Rows(0)("Plazo")) Then Return dtmFecha
         Plazo = dtAux.Rows(0)("Plazo")
         '' obtención del lote mínimo para ese artículo en el almacén predeterminado
         Dim ofilter As New Filter
