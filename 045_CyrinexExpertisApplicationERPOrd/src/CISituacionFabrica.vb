@@ -226,6 +226,7 @@ Public Class CISituacionFabrica
       Dim objfrm As New FrmOrigenOrden
       objfrm.DtOrigen = dt
       objfrm.ShowDialog()
+      objfrm.Dispose()
     Else
       ExpertisApp.GenerateMessage("Esta Orden no tiene ningun origen.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
     End If
