@@ -268,4 +268,13 @@
         End Try
     End Sub
 
+    ' A work report with fewer good parts than a box holds gives one label of the parts it made: report
+    ' 990454 made 5 tables, and with 10 a box its label says 5 (issue 87).
+    <Test()> Public Sub LaEtiquetaDeUnParteConMenosPiezasQueLaCajaLlevaSuCantidad()
+        Dim impresora As New Cyrinex.Expertis.Application.ERP.OrdenFabricacion.Impresora(990454)
+        impresora.PiezasCaja = 10
+        Dim etiquetas As DataTable = impresora.GenerarEtiquetas()
+        CollectionAssert.AreEqual({5}, etiquetas.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("Cantidad"))).ToList())
+    End Sub
+
 End Class
