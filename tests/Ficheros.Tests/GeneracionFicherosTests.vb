@@ -31,6 +31,27 @@
         Assert.AreEqual("Fichero plano de prueba (cambiado)", New Cyrinex.Expertis.Business.Ficheros.FicherosModelo().SelOnPrimaryKey("TXT01").Rows(0)("DescModelo"))
     End Sub
 
+    ' A flat file whose lines end in a lone CR and whose last line holds the #VARIABLE# marker with
+    ' no lines after it (General.CrearFichero): each line once, the marker emptied (issue 87).
+    <Test()> Public Sub ElFicheroConRetornoDeCarroYVariableAlFinalEscribeCadaLineaUnaVez()
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "fich_" & Guid.NewGuid().ToString("N"))
+        Try
+            Dim datos As New FicherosModeloDetalle.EstDatosFichero
+            datos.DtDatos = New DataTable
+            datos.DtDatos.Columns.Add("Linea", GetType(String))
+            For Each linea As String In {"R1", "R2", "CAB#VARIABLE#"}
+                datos.DtDatos.Rows.Add(linea)
+            Next
+            datos.StrRutaFichero = carpeta
+            datos.StrFichero = "VAR87"
+            datos.DataDelim.IDDelFila = enumFichDelimFila.Retorno_de_carro_CR
+            Assert.AreEqual(String.Empty, Cyrinex.Expertis.Application.ERP.GeneracionFicheros.General.CrearFichero(datos, enumTipoSalidaFicheroDeclaracion.Posicional))
+            Assert.AreEqual("R1" & vbCr & "R2" & vbCr & "CAB" & vbCr, File.ReadAllText(Path.Combine(carpeta, "VAR87")))
+        Finally
+            If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
+        End Try
+    End Sub
+
     ' "Generar Fichero" of the declarations screen: the year and folder chosen in FrmLanzarFichero,
     ' the model's layout is evaluated and written as one fixed-width line in TXT01-20240101-20241231-2024 (the model, its dates and year); the
     ' declaration is kept in the model's history with the file's name and folder.

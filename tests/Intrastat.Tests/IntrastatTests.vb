@@ -128,4 +128,20 @@ Imports System.IO
         CollectionAssert.AreEqual({"FI038-0001", "FI038-0001"}, (From r As DataRow In datos.Rows Select CStr(r("NFactura"))).ToArray())
     End Sub
 
+    ''' <summary>A model whose lines end in a lone CR writes each line with CR alone (issue 87).</summary>
+    <Test()> Public Sub UnModeloConRetornoDeCarroTerminaCadaLineaEnCR()
+        Dim datos As New Cyrinex.Expertis.Business.Ficheros.FicherosModeloDetalle.EstDatosFichero
+        datos.DtDatos = New DataTable
+        datos.DtDatos.Columns.Add("Linea", GetType(String))
+        datos.DtDatos.Rows.Add("L1;")
+        datos.DtDatos.Rows.Add("L2;")
+        datos.StrRutaFichero = Carpeta
+        datos.StrFichero = "CR87"
+        datos.AñoDeclaracionIVA = 2024
+        datos.NDeclaracionIVA = 1
+        datos.DataDelim.IDDelFila = Cyrinex.Expertis.Business.BusinessEnum.enumFichDelimFila.CR
+        Assert.AreEqual(String.Empty, Cyrinex.Expertis.Application.ERP.Intrastat.General.CrearFichero(datos))
+        Assert.AreEqual("L1" & vbCr & "L2" & vbCr, File.ReadAllText(Path.Combine(Carpeta, "CR87-2024-1")))
+    End Sub
+
 End Class
