@@ -198,7 +198,7 @@ Public Class FrmImprimirFichero
         Dim dtbParametros As DataTable = CType(GrdParametros.DataSource, DataTable)
         If Not dtbParametros Is Nothing Then
             If dtbParametros.Rows.Count > 0 Then
-                If dtbParametros.Rows(0).RowState = DataRowState.Modified Then
+                If Not dtbParametros.GetChanges(DataRowState.Modified) Is Nothing Then
                     Dim FicheroParametros As New FicheroParametros
                     FicheroParametros.Update(dtbParametros)
                 End If
