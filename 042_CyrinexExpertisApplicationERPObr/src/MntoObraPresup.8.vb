@@ -120,12 +120,12 @@ Partial Public Class MntoObraPresup
 
                         ' The check runs on a copy of the table, so setting RowFilter here does
                         ' not change what the grid shows.
-                        Dim dvTrabajos As New DataView(DirectCast(GridTrabajos.DataSource, DataView).Table.Copy)
+                        Dim dvTrabajos As New DataView(If(TypeOf GridTrabajos.DataSource Is DataView, DirectCast(GridTrabajos.DataSource, DataView).Table, DirectCast(GridTrabajos.DataSource, DataTable)).Copy)
                         Dim flt As New Filter
                         flt.Add(New StringFilterItem("CodTrabajo", e.Value))
                         ' A code must be unique only among siblings: children of the selected job
                         ' in per-level mode, otherwise root rows with no parent.
-                        If rbtPorNivelTrabajos.Checked Then
+                        If rbtPorNivelTrabajos.Checked AndAlso Not IsNothing(drTrabajos) Then
                             flt.Add(New NumberFilterItem("IDTrabajoPresupPadre", drTrabajos("IDTrabajoPresup")))
                         Else
                             flt.Add(New IsNullFilterItem("IDTrabajoPresupPadre", True))
