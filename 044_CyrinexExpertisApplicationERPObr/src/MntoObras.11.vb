@@ -348,6 +348,7 @@ Partial Public Class MntoObras
                 strNumTrabajo = strCodTrabajo
             Else ' y si no es que está por codigopadre
                 filtro.Add(New IsNullFilterItem("IDTrabajoPadre", True))
+                strNumTrabajo = strCodTrabajo
                 'Recuperar ultimo hijo con ese padre
             End If
             dvTrabajos.RowFilter = filtro.Compose(New AdoFilterComposer)
@@ -412,6 +413,7 @@ Partial Public Class MntoObras
         gTrab.Columns("DescTrabajo").DefaultValue = DBNull.Value
         gTrab.Columns("CodTrabajoPadre").DefaultValue = DBNull.Value
         gTrab.Columns("IDTrabajoPadre").DefaultValue = DBNull.Value
+        gTrab.Columns("Nivel").DefaultValue = DBNull.Value
 
 
         ' Only in the by-level view, with a work item selected, does the new row become a child of
@@ -571,13 +573,13 @@ Partial Public Class MntoObras
 
 #Region "Delegates"
     Private Function ExisteTrabajoEnNivel(ByVal d As DataRow) As Boolean
-        Return d.Item("CodTrabajo") = Me.CurrentAddNewRow("CodTrabajo") AndAlso d.Item("IDTrabajoPadre") Is Nothing
+        Return d.RowState <> DataRowState.Deleted AndAlso d.Item("CodTrabajo") = Me.CurrentAddNewRow("CodTrabajo") AndAlso Engine.Global.Eq(d.Item("IDTrabajoPadre"), Me.CurrentAddNewRow("IDTrabajoPadre"))
     End Function
 
     Private Function ExisteTrabajo(ByVal d As DataRow) As Boolean
         ' Matches any row in the whole table with the code being added, at any level. The
         ' comparison ignores letter case.
-        Return d.Item("CodTrabajo") = Me.CurrentAddNewRow("CodTrabajo")
+        Return d.RowState <> DataRowState.Deleted AndAlso d.Item("CodTrabajo") = Me.CurrentAddNewRow("CodTrabajo")
     End Function
 #End Region
 #End Region
