@@ -373,6 +373,7 @@ Partial Public Class MntoObraPresup
             .Columns("DescTrabajo").DefaultValue = DBNull.Value
             .Columns("CodTrabajoPadre").DefaultValue = DBNull.Value
             .Columns("IDTrabajoPresupPadre").DefaultValue = DBNull.Value
+            .Columns("Nivel").DefaultValue = DBNull.Value
 
             If rbtPorNivelTrabajos.Checked AndAlso Not drTrabajos Is Nothing Then
 
