@@ -150,7 +150,10 @@ Partial Public Class MntoObras
 
                 ' The context menu is offered only for nodes of a project other than the record
                 ' being edited.
-                If Me.CurrentRow("IDObra") <> mintIDObraSeleccionado Then MenuEstructura.Show()
+                If Me.CurrentRow("IDObra") <> mintIDObraSeleccionado Then
+                    MnuVerObras.Visible = Janus.Windows.UI.InheritableBoolean.True
+                    MenuEstructura.Show()
+                End If
             End If
 
         End If
@@ -440,7 +443,7 @@ Partial Public Class MntoObras
             ElseIf Engine.Global.Length(.Value("FechaRetencion")) = 0 AndAlso (Engine.Global.Length(.Value("Periodo")) = 0 OrElse Engine.Global.Length(.Value("TipoPeriodo")) = 0) Then
                 e.Cancel = True
                 ExpertisApp.GenerateMessage("Debe indicar la Fecha de Retención, o bien, el Período.", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf CType(Me.GridProveedores.DataSource, DataTable).AsEnumerable().Where(Function(dr As DataRow) Engine.Global.Eq(dr("IDProveedor"), .Value("IDProveedor"))).Count > 0 Then
+            ElseIf CType(Me.GridProveedores.DataSource, DataTable).AsEnumerable().Where(Function(dr As DataRow) dr.RowState <> DataRowState.Deleted AndAlso Engine.Global.Eq(dr("IDProveedor"), .Value("IDProveedor"))).Count > 0 Then
                 e.Cancel = True
                 ExpertisApp.GenerateMessage("El Proveedor ya está en esta obra.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
