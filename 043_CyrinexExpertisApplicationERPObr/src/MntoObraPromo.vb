@@ -162,9 +162,8 @@ Public Class MntoObraPromo
 
     Private Sub CmdUrlContrato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdUrlContrato.Click
         OpenDialog1.InitialDirectory = ExpertisApp.Path()
-        OpenDialog1.ShowDialog()
-        ' The path is replaced only when the dialog holds a file name.
-        If OpenDialog1.FileName <> String.Empty Then Me.txtURLContrato.Text = OpenDialog1.FileName
+        ' The path is replaced only when the dialog is accepted with a file name.
+        If OpenDialog1.ShowDialog() = DialogResult.OK AndAlso OpenDialog1.FileName <> String.Empty Then Me.txtURLContrato.Text = OpenDialog1.FileName
     End Sub
 
     Private Sub cmdIRPFWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdIRPFWord.Click
