@@ -92,8 +92,7 @@ Partial Public Class MntoFichaVenta
     ''' <summary>The contract template of the unit, chosen from a file.</summary>
     Private Sub cmdContratoTipo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContratoTipo.Click
         OpenDialog1.InitialDirectory = ExpertisApp.Path
-        OpenDialog1.ShowDialog()
-        If OpenDialog1.FileName <> String.Empty Then
+        If OpenDialog1.ShowDialog() = DialogResult.OK AndAlso OpenDialog1.FileName <> String.Empty Then
             txtURLContratoTipo.Text = OpenDialog1.FileName
         End If
     End Sub
@@ -101,8 +100,7 @@ Partial Public Class MntoFichaVenta
     ''' <summary>The unit's signed sale contract, chosen from a file.</summary>
     Private Sub cmdContratoVenta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContratoVenta.Click
         OpenDialog1.InitialDirectory = ExpertisApp.Path
-        OpenDialog1.ShowDialog()
-        If OpenDialog1.FileName <> String.Empty Then
+        If OpenDialog1.ShowDialog() = DialogResult.OK AndAlso OpenDialog1.FileName <> String.Empty Then
             txtDocContratoLocal.Text = OpenDialog1.FileName
         End If
     End Sub
