@@ -3,6 +3,7 @@
 ' Trabajo" dialog and a certification through its "Nueva Certificación" dialog are saved with the project.
 ' A new work on a project without works goes to the root; a planned material line's quantity follows its
 ' unit quantity (typed only on a manual line) and the total; a planned expense line without its work is refused.
+' An increment that another work has may be added to a work's planned materials.
 <TestFixture()> Public Class MntoObrasTests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -165,6 +166,46 @@
             Assert.AreEqual("Primera", dt.Rows(0)("DescCertificacion"))
             Dim lineas As DataTable = New ObraCertificacionTrabajo().Filter(New NumberFilterItem("IDCertificacion", dt.Rows(0)("IDCertificacion")))
             Assert.AreEqual(IDTrabajo, CInt(lineas.Rows(0)("IDTrabajo")))
+        Finally
+            Expertis.ScreenSupport.Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    <Test()> Public Sub UnIncrementoDeOtroTrabajoNoImpideElMismoEnEste()
+        Dim IDObra As Integer = Datos.Obra()
+        Dim IDTrabajo As Integer = Datos.Trabajo(IDObra, 4)
+        Dim IDOtro As Integer = Datos.Trabajo(IDObra, 2)
+        Dim IDIncremento As Integer = Datos.Trabajo(IDObra, 1)
+        For Each linea As Object() In {New Object() {IDTrabajo, False, DBNull.Value}, New Object() {IDOtro, True, IDIncremento}}
+            Datos.Fila(New ObraMaterial(), "IDLineaMaterial", Datos.NuevoID(), "IDObra", IDObra, "IDTrabajo", linea(0), "CodTrabajo", CStr(linea(0)), "QPrevTrabajo", 4, "IDMaterial", Datos.Material, _
+                       "QUnidad", 1, "QPrev", 4, "PrecioPrevMatA", 10, "ImpPrevMatA", 40, "Manual", False, "TipoIncremento", linea(1), "IDTrabajoIncremento", linea(2), "Estado", 0, _
+                       "UdValoracion", 1, "Dto1", 0, "Dto2", 0, "Dto3", 0, "DtoVenta1", 0, "DtoVenta2", 0, "DtoVenta3", 0, "PrecioVentaA", 0, "ImpPrevMatVentaA", 0, _
+                       "MargenPrev", 0, "TipoFacturacion", 0, "Facturable", False, "Expedible", False, "Precio", 10)
+        Next
+        Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoObras = AbrirObra(IDObra)
+        Try
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub()
+                                                             form.TabObras.SelectedTab = form.TabPageTrabajos
+                                                             Dim clic As Reflection.MethodInfo = GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                             clic.Invoke(form.TabObras, New Object() {EventArgs.Empty})
+                                                             form.TabTrabajos.TabPages("Previstos").Selected = True
+                                                             clic.Invoke(form.TabTrabajos, New Object() {EventArgs.Empty})
+                                                             form.TabPrevistos.TabPages("MaterialesPrev").Selected = True
+                                                             clic.Invoke(form.TabPrevistos, New Object() {EventArgs.Empty})
+                                                         End Sub)
+            ' The increment the other work has is added to this one's planned materials.
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub()
+                                                             Dim g As Janus.Windows.GridEX.GridEX = form.GridMaterialPrev
+                                                             g.Row = -1
+                                                             g.SetValue("IDTrabajo", IDTrabajo)
+                                                             g.SetValue("CodTrabajo", CStr(IDTrabajo))
+                                                             g.SetValue("IDTrabajoIncremento", IDIncremento)
+                                                             g.SetValue("TipoIncremento", True)
+                                                             g.UpdateData()
+                                                             System.Windows.Forms.Application.DoEvents()
+                                                         End Sub)
+            Dim dt As DataTable = Expertis.ScreenSupport.Pantallas.Datos(form.GridMaterialPrev)
+            Assert.AreEqual(1, dt.Select("IDTrabajo = " & IDTrabajo & " AND IDTrabajoIncremento = " & IDIncremento).Length)
         Finally
             Expertis.ScreenSupport.Pantallas.Cerrar()
         End Try
