@@ -661,9 +661,7 @@ Public Class FacturacionElectronica
                             BlnFileMoved = True
                         Catch exFile As Exception
                         End Try
-                        If BlnFileMoved Then
-                            BlnFileMoved = True
-                        Else
+                        If Not BlnFileMoved Then
                             Thread.Sleep(1500)
                             IntCountTry = IntCountTry - 1
                         End If
@@ -740,9 +738,7 @@ Public Class FacturacionElectronica
                             BlnFileMoved = True
                         Catch exFile As Exception
                         End Try
-                        If BlnFileMoved Then
-                            BlnFileMoved = True
-                        Else
+                        If Not BlnFileMoved Then
                             Thread.Sleep(1500)
                             IntCountTry = IntCountTry - 1
                         End If

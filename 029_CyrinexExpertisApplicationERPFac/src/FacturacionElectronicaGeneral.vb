@@ -588,9 +588,7 @@ Public Class FacturacionElectronicaGeneral
 
             End Try
 
-            If success Then
-                success = True
-            Else
+            If Not success Then
                 System.Threading.Thread.Sleep(1500)
                 retryTimes -= 1
             End If

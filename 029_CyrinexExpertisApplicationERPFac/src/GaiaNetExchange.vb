@@ -1157,11 +1157,6 @@ Partial Public Class GaiaNetExchange
 
         End Sub
 
-        Public Sub New(ByVal Logeado As Boolean, ByVal NIFLogin As Boolean)
-            Me.Logeado = Logeado
-            Me.NIFLogin = NIFLogin
-        End Sub
-
         Public Sub New(ByVal Logeado As Boolean, ByVal NIFLogin As String)
             Me.Logeado = Logeado
             Me.NIFLogin = NIFLogin
