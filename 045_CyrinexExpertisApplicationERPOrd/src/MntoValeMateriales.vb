@@ -418,7 +418,7 @@ Public Class MntoValeMateriales
         If Not Me.DesignMode Then
             If e.KeyCode = Keys.F4 And Not e.Shift Then
                 ' F4 on the quantity column opens the same breakdown dialog as the column button.
-                If Grid.Col = Grid.Columns("Cantidad").Position Then
+                If Grid.Col = Grid.Columns("CantidadMarca1").Position Then
                     If CBool(Grid.GetValue("GestionStockPorLotes")) Then
                         mLotes.ShowDialog(Grid.GetValue("IDOrdenEstructura"))
                     ElseIf CBool(Grid.GetValue("NSerieObligatorio")) Then
@@ -509,7 +509,7 @@ Public Class MntoValeMateriales
             mSeries.UsarColumnaSeleccion = True
             mSeries.Filtro.Clear()
             mSeries.Filtro.Add(New BooleanFilterItem("Disponible", True))
-
+            mSeries.FiltroPorAlmacen = True
         End If
 
         e.Desglose.Documento = CType(Grid.GetValue("NOrden"), String)
@@ -520,7 +520,7 @@ Public Class MntoValeMateriales
     Protected Overridable Sub AbrirNSerie()
         ' Same dialog setup as mSeries_ShowLotesDialog, applied before opening the serial dialog
         ' directly.
-        If Grid.GetValue("CantidadMarca1") < 0 Then
+        If IsNumeric(Grid.GetValue("CantidadMarca1")) AndAlso CDbl(Grid.GetValue("CantidadMarca1")) < 0 Then
             mSeries.ModoRecuentoSalidas = [Shared].ModoRecuentoSalidas.Todos
             mSeries.ValorPorDefectoSeleccionEstado = "0"
             mSeries.ClaseMovimiento = [Shared].ClaseMovimiento.Salida
@@ -535,6 +535,7 @@ Public Class MntoValeMateriales
             mSeries.UsarColumnaSeleccion = True
             mSeries.Filtro.Clear()
             mSeries.Filtro.Add(New BooleanFilterItem("Disponible", True))
+            mSeries.FiltroPorAlmacen = True
         End If
         mSeries.ShowDialog(Grid.GetValue("IDOrdenEstructura"))
     End Sub
