@@ -141,11 +141,11 @@ Public Class ReimpresionEtiqueta
                 Dim DrPieza As DataRow
                 Dim NuevaFila As DataRow
                 For Each DrPieza In Dt.Select
-                    ' With fewer pieces than a box holds, one label is made, and it shows the full
-                    ' box size. For example, 7 pieces in boxes of 10 give one label reading 10.
+                    ' With fewer pieces than a box holds, one label is made, and it shows the real
+                    ' piece count. For example, 7 pieces in boxes of 10 give one label reading 7.
                     If IntPiezasBuenas < IntPiezasCaja Then
-                        NumEmpaquetados = 1
-                        IntQRestoPieza = 0
+                        NumEmpaquetados = 0
+                        IntQRestoPieza = IntPiezasBuenas
                     Else
                         ' When the box size is 0 and pieces are not below it, both counts keep
                         ' their earlier values, which are zero for the first row, so no labels are
