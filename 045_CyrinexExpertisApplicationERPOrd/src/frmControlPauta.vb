@@ -134,6 +134,7 @@ Public Class frmControlPauta
                                 frmEnsayo.lblEspecificacion.Text = .GetValue("Especificacion") & String.Empty
 
                                 frmEnsayo.ShowDialog()
+                                frmEnsayo.Dispose()
                             End If
                     End Select
                 End If
