@@ -257,6 +257,7 @@ Public Class frmRecogidaDatos
         Dim ReadFiche As New IO.StreamReader(StrFicheroDestino)
         Dim nLinea As Integer = 1
         CreateLogItem(ParseFormatString(MensajeLog(7), StrFicheroDestino), MsgBoxStyle.OkOnly, 1)
+        Try
         ' nLinea starts at 1 so that logged line numbers match the file's line numbers.
         Dim strLinea As String = ReadFiche.ReadLine
         While Not strLinea Is Nothing
@@ -267,9 +268,11 @@ Public Class frmRecogidaDatos
             nLinea = nLinea + 1
         End While
 
+        Finally
         ' The reader must be closed before RenombrarFichero, since moving a file that is still
         ' open for reading fails.
         ReadFiche.Close() 'Cerramos el Fichero, ya que ha Terminado de importarlo.
+        End Try
 
         'Renombramos el Fichero de Entrada para que deje de estar activo.
         RenombrarFichero(StrFicheroDestino)
@@ -307,6 +310,7 @@ Public Class frmRecogidaDatos
                 End With
 
                 ' Each line is saved through its own OFControl and Update call.
+                On Error Resume Next
                 OFC.Update(dtFField)
 
                 If Err.Number <> 0 Then
@@ -344,6 +348,7 @@ Public Class frmRecogidaDatos
 
     Private Sub AsignarValor(ByRef DrBono As DataRow, ByVal strFieldName As String, ByVal nLinea As Long, _
                             ByVal StrLinea As String, ByVal lngMidStart As Long, ByVal lngMidLen As Long)
+        On Error Resume Next
 
         If strFieldName = "FechaInicio" OrElse strFieldName = "FechaFin" Then
             DrBono(strFieldName) = ConvertirAFecha(StrLinea.Substring(lngMidStart, lngMidLen))
