@@ -241,13 +241,16 @@ Partial Public Class MntoPedidoCompra
             ' One entry per order line, so an article that appears on several lines is repeated in
             ' the filter list.
             Dim aID As String()
-            ReDim aID(dt.Rows.Count - 1)
+            Dim lstID As New System.Collections.Generic.List(Of String)
 
             Dim i As Integer
             For i = 0 To dt.Rows.Count - 1
-                ' Every row of the grid source is read, whatever its row state.
-                aID(i) = CStr(dt.Rows(i)("IDArticulo"))
+                ' Rows deleted in the grid but not yet saved are skipped.
+                If dt.Rows(i).RowState <> DataRowState.Deleted Then
+                    lstID.Add(CStr(dt.Rows(i)("IDArticulo")))
+                End If
             Next
+            aID = lstID.ToArray()
 
             Dim f As New Filter
 
@@ -442,9 +445,9 @@ Partial Public Class MntoPedidoCompra
             jngLineaPedido.Columns("Dto").DefaultValue = CurrentRow("Dto")
 
             ' Under Option Compare Text this comparison ignores case. An empty purchase type is
-            ' treated like subcontracting, so lines default to material; any other type defaults
+            ' treated like the normal type, so lines default to material; any other type defaults
             ' to "other".
-            If Length(CurrentRow("IDTipoCompra")) = 0 OrElse CurrentRow("IDTipoCompra") = mCompraSubcontr Then
+            If Length(CurrentRow("IDTipoCompra")) = 0 OrElse CurrentRow("IDTipoCompra") = mCompraNormal Then
                 jngLineaPedido.Columns("TipoLineaCompra").DefaultValue = enumaclTipoLineaAlbaran.aclTipoMateria
             Else
                 jngLineaPedido.Columns("TipoLineaCompra").DefaultValue = enumaclTipoLineaAlbaran.aclTipoOtro
