@@ -70,9 +70,10 @@ Partial Public Class MntoPedidoCompra
     Private Sub CargarSeguimientoTarifa(ByVal strTexto As String, ByVal strLabel As String)
         Dim frm As New FormularioTexto
         frm.Text = strLabel
-        frm.SoloLectura = False
+        frm.SoloLectura = True
         frm.Texto = strTexto
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub jngLineaPedido_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles jngLineaPedido.FormattingRow
         ' The DBNull check must come first, since comparing a null cell with the enum would fail.
