@@ -88,7 +88,7 @@ Partial Public Class MntoPedidoCompra
                     oTreeMAlbaran.ImageIndex = 0
                     oTreeMAlbaran.SelectedImageIndex = 0
 
-                ElseIf InStr(oTreeMAlbaran.Text, oRow1("IDAlbaran")) = 0 Then
+                ElseIf Not Equals(oTreeMAlbaran.Tag, oRow1("IDAlbaran")) Then
                     oTreeMAlbaran = TreGenerados.Nodes.Add(ExpertisApp.Traslate("Albarán") & ": " & oRow1("NAlbaran"))
                     oTreeMAlbaran.Tag = oRow1("IDAlbaran")
                     oTreeMAlbaran.ImageIndex = 0
@@ -103,6 +103,7 @@ Partial Public Class MntoPedidoCompra
                 oFilterFact.Add(New NumberFilterItem("IdAlbaran", oRow1("IDAlbaran")))
                 oFilterFact.Add(New NumberFilterItem("IdPedido", CurrentRow("IDPedido")))
                 Dim oDT2 As DataTable = ODE.Filter("vFrmMntoAlbaranCompraFacturasGeneradas", oFilterFact, lStrSelFact)
+                oTreeMFactura = Nothing
 
 
                 If Not IsNothing(oDT2) Then
@@ -114,7 +115,7 @@ Partial Public Class MntoPedidoCompra
                                 oTreeMFactura.Tag = oRow2("IDFactura")
                                 oTreeMFactura.ImageIndex = 1
                                 oTreeMFactura.SelectedImageIndex = 1
-                            ElseIf InStr(oTreeMFactura.Text, oRow2("NFactura")) = 0 Then
+                            ElseIf Not Equals(oTreeMFactura.Tag, oRow2("IDFactura")) Then
                                 oTreeMFactura = oTreeMAlbaran.Nodes.Add(ExpertisApp.Traslate("Factura") & ": " & oRow2("NFactura"))
                                 oTreeMFactura.Tag = oRow2("IDFactura")
                                 oTreeMFactura.ImageIndex = 1
@@ -184,14 +185,14 @@ Partial Public Class MntoPedidoCompra
             If IsNumeric(oDT.Rows(0).Item("IDPVPrincipal")) And IsNumeric(oDT.Rows(0).Item("IDPVSecundaria")) And CurrentRow("EntregaProveedor") Then
                 mCadena = "Este pedido proviene del pedido de venta original Nº " & oDT.Rows(0).Item("NPVPrincipal")
                 mCadena = mCadena & " y se sirve con el pedido de venta Nº " & oDT.Rows(0).Item("NPVSecundaria")
-                mCadena = mCadena & " de la empresa " & Quoted(BaseDatos(oDT.Rows(0).Item("IDBDSecundaria"))) & "."
+                mCadena = mCadena & " de la empresa " & BaseDatos(oDT.Rows(0).Item("IDBDSecundaria")) & "."
                 mCadena = mCadena & vbCrLf & "Deberá avisar de la modificación."
 
                 MessageBox.Show(mCadena, "Compra-Venta entre empresas", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             ElseIf IsNumeric(oDT.Rows(0).Item("IDPVSecundaria")) Then
                 mCadena = "Este pedido está relacionado con el pedido de venta Nº " & oDT.Rows(0).Item("NPVSecundaria")
-                mCadena = mCadena & " de la empresa " & Quoted(BaseDatos(oDT.Rows(0).Item("IDBDSecundaria"))) & "."
+                mCadena = mCadena & " de la empresa " & BaseDatos(oDT.Rows(0).Item("IDBDSecundaria")) & "."
                 mCadena = mCadena & vbCrLf & "Deberá avisar de la modificación."
                 MessageBox.Show(mCadena, "Compra-Venta entre empresas", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
