@@ -163,7 +163,7 @@ Partial Public Class MntoPedidoVenta
         With Me.gridLineaPedido
             If Engine.Global.Length(.Value("IdArticulo")) = 0 Then ExpertisApp.GenerateMessage("El Artículo es un dato obligatorio.") : Exit Function
             If Engine.Global.Length(.Value("DescArticulo")) = 0 Then ExpertisApp.GenerateMessage("La descripción del Artículo es obligatoria") : Exit Function
-            If Not IsNumeric(.Value("QPedida")) Or .Value("QPedida") = 0 Then
+            If Not IsNumeric(.Value("QPedida")) OrElse .Value("QPedida") = 0 Then
                 Dim Mensaje As String = "Cantidad no válida."
                 ExpertisApp.GenerateMessage(Mensaje, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, ExpertisApp.Title)
                 Exit Function
