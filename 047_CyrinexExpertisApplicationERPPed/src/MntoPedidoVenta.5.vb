@@ -220,7 +220,7 @@ Partial Public Class MntoPedidoVenta : Inherits SimpleMnto
                     End If
                 Case "Estado"
                     'OT 7-10830 No poder cambiar manualmente el estado de una linea de pedido a parcialmente servido o servido
-                    If e.Value = enumpclEstado.enumpvlEstadoParcialmenteServido OrElse e.Value = enumpclEstado.enumpvlEstadoServido Then
+                    If e.Value = enumpvlEstado.pvlParcialmenteServido OrElse e.Value = enumpvlEstado.pvlServido Then
                         ExpertisApp.GenerateMessage("No se puede establecer manualmente el valor de Parcialmente Servido o Servido en el Estado de la linea de pedido.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         e.Value = e.InitialValue
                     End If
