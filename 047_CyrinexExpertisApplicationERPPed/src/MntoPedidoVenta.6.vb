@@ -117,7 +117,7 @@ Partial Public Class MntoPedidoVenta
         If Not mDataBases Is Nothing AndAlso mDataBases.Rows.Count > 0 Then
             intPos = mDataBases.DefaultView.Find(IDBaseDatos)
             If intPos >= 0 Then
-                Return Quoted(mDataBases.DefaultView(intPos)("DescBaseDatos"))
+                Return mDataBases.DefaultView(intPos)("DescBaseDatos") & String.Empty
             End If
         End If
         ' An unknown database, or an empty list, gives an empty description.
