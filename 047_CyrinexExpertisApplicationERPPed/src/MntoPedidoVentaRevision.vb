@@ -362,8 +362,8 @@ Partial Public Class MntoPedidoVenta
     Protected Overridable Sub advDireccionEnvio_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles advDireccionEnvio.SetPredefinedFilter
         Dim DataGrupoCliente As New Cliente.DataGrupoCliente
 
-        ' IDCliente must not be DBNull here, because CType to String fails on it.
-        DataGrupoCliente.IDCliente = CType(Me.CurrentRow.Item("IDCliente"), String)
+        ' A null IDCliente, as on a new order with no customer yet, is read as an empty string.
+        DataGrupoCliente.IDCliente = CType(Nz(Me.CurrentRow.Item("IDCliente"), String.Empty), String)
         DataGrupoCliente.TipoGrupo = "Direccion"
 
         Dim strGrupo As String = ExpertisApp.ExecuteTask(Of Cliente.DataGrupoCliente, String)(AddressOf Cliente.Grupo, DataGrupoCliente)
@@ -388,7 +388,7 @@ Partial Public Class MntoPedidoVenta
     Protected Overridable Sub advDireccionFactura_SetPredefinedFilter(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchFilterEventArgs) Handles advDireccionFactura.SetPredefinedFilter
         Dim DataGrupoCliente As New Cliente.DataGrupoCliente
 
-        DataGrupoCliente.IDCliente = CType(Me.CurrentRow.Item("IDCliente"), String)
+        DataGrupoCliente.IDCliente = CType(Nz(Me.CurrentRow.Item("IDCliente"), String.Empty), String)
         DataGrupoCliente.TipoGrupo = "Direccion"
 
         Dim strGrupo As String = ExpertisApp.ExecuteTask(Of Cliente.DataGrupoCliente, String)(AddressOf Cliente.Grupo, DataGrupoCliente)
