@@ -185,6 +185,8 @@ Public Class CIOrdenesACrear
                     Cancelar = True
                     ExpertisApp.GenerateMessage("No hay líneas para generar Ordenes de Fabricación.")
                 End If
+            Else
+                Cancelar = True
             End If
         Else
             Cancelar = True
@@ -336,7 +338,7 @@ Public Class CIOrdenesACrear
                     Dim drDiferencia As DataRow() = mdtOrdenesInicio.Select(strFilter)
 
                     If Not drDiferencia Is Nothing AndAlso drDiferencia.Length > 0 Then
-                        dblDiferencia = Math.Abs(drDiferencia(0)("Diferencia"))
+                        If Nz(drDiferencia(0)("Diferencia"), 0) < 0 Then dblDiferencia = Math.Abs(drDiferencia(0)("Diferencia"))
                     End If
                 End If
 
@@ -366,7 +368,7 @@ Public Class CIOrdenesACrear
                 DatosCalculo.LoteMRP = Grid.GetValue("AplicarLoteMRP")
                 DatosCalculo.Lote = Grid.GetValue("LoteMinimo")
                 DatosCalculo.Capacidad = Grid.GetValue("CapacidadDiaria")
-                DatosCalculo.QFabricar = Grid.GetValue("Diferencia")
+                DatosCalculo.QFabricar = e.Value
                 Grid.SetValue("PlazoCalculado", ExpertisApp.ExecuteTask(Of Articulo.DatosArtCalculo, Double) _
                          (AddressOf Articulo.CalcularPlazoFabrica, DatosCalculo))
                 ' The end date is derived from the recalculated lead time, so it must be set after
@@ -374,7 +376,7 @@ Public Class CIOrdenesACrear
                 Grid.SetValue("FechaFin", SumarFechaCalendario(Grid.GetValue("FechaInicio"), Grid.GetValue("PlazoCalculado")))
 
             Case "FechaInicio"
-                Grid.SetValue("FechaFin", SumarFechaCalendario(Grid.GetValue("FechaInicio"), Grid.GetValue("PlazoCalculado")))
+                Grid.SetValue("FechaFin", SumarFechaCalendario(e.Value, Grid.GetValue("PlazoCalculado")))
 
         End Select
 
