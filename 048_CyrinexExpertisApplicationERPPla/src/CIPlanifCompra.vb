@@ -246,10 +246,9 @@ Public Class CIPlanifCompra
           EstadoAgrup = EnumGridAgrup.ArticuloSemana
           AccionAgrupar(intDias)
           MStrNivelAgrup = CStr(intDias) & " " & ExpertisApp.Traslate("Días")
+          Me.Toolbar.Commands("ExecuteActions").Commands("Ajustar Origen Planificación").Visible = Janus.Windows.UI.InheritableBoolean.False
         End If
       End If
-
-      Me.Toolbar.Commands("ExecuteActions").Commands("Ajustar Origen Planificación").Visible = Janus.Windows.UI.InheritableBoolean.False
     End Sub
 
     Private Sub AccionAgruparArticulo()
