@@ -54,9 +54,13 @@ Public Class ItemTareaPlanif
         strTexto = strTexto & "Tarea: " & dr.Item("NTarea") & " - " & dr.Item("DescTarea") & vbCrLf
         strTexto = strTexto & "Oficio: " & dr.Item("DescOficio")
         Me.Texto = strTexto
-        ' IIf evaluates both branches, so HorasRestantes is read and converted even when
-        ' HorasDisponibles is given, and a DBNull there throws either way.
-        Me.HorasAsignar = IIf(HorasDisponibles = 0, Cyrinex.Expertis.Engine.Global.xRound(CDbl(dr.Item("HorasRestantes")), 2), HorasDisponibles)
+        ' HorasRestantes is read and converted only when HorasDisponibles is zero, and a DBNull
+        ' there throws in that case.
+        If HorasDisponibles = 0 Then
+            Me.HorasAsignar = Cyrinex.Expertis.Engine.Global.xRound(CDbl(dr.Item("HorasRestantes")), 2)
+        Else
+            Me.HorasAsignar = HorasDisponibles
+        End If
         Me.IDObra = dr.Item("IDObra")
         Me.IDTrabajo = dr.Item("IDTrabajo")
 
@@ -206,7 +210,11 @@ Public Class ItemTrabajoPlanif
         strTexto = strTexto & "Trabajo: " & dr.Item("CodTrabajo") & " - " & dr.Item("DescTrabajo") & vbCrLf
         strTexto = strTexto & "Oficio: " & dr.Item("DescOficio")
         Me.Texto = strTexto
-        Me.HorasAsignar = IIf(HorasDisponibles = 0, Cyrinex.Expertis.Engine.Global.xRound(CDbl(dr.Item("HorasRestantes")), 2), HorasDisponibles)
+        If HorasDisponibles = 0 Then
+            Me.HorasAsignar = Cyrinex.Expertis.Engine.Global.xRound(CDbl(dr.Item("HorasRestantes")), 2)
+        Else
+            Me.HorasAsignar = HorasDisponibles
+        End If
         Me.IDObra = dr.Item("IDObra")
         Me.IDTrabajo = dr.Item("IDTrabajo")
 
