@@ -375,7 +375,7 @@ Partial Public Class Planificador
             item.TPItems(item.TPItems.Length - 1).OficioConOperario = drwDato("OficioConOperario")
             item.TPItems(item.TPItems.Length - 1).IDObra = drwDato("IDObra")
             item.TPItems(item.TPItems.Length - 1).IDTrabajo = drwDato("IDTrabajo")
-            CFControl1.AddItem(item.TPItems(item.TPItems.Length - 1), fila, True)
+            If fila >= 0 Then CFControl1.AddItem(item.TPItems(item.TPItems.Length - 1), fila, True)
 
             ' Encadenar el objeto anterior con el nuevo.
             If Not itemAnterior Is Nothing Then
