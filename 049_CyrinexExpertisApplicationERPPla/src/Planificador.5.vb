@@ -423,7 +423,7 @@ Partial Public Class Planificador
                 ' Spreading stops when the remainder reaches zero or the next period ends
                 ' after FechaFin. Hours still left then stay unassigned. Example: 17 left with
                 ' periods taking 8, 8 and 1 gives 9, then 1, then 0.
-                While dblAsignadas > 0 And CDate(Format(objPeriodoInicial.EndDate, Me.FORMATFECHA)) <= CDate(Format(objItem.FechaFin, Me.FORMATFECHA))
+                While dblAsignadas > 0 AndAlso Not objPeriodoInicial Is Nothing AndAlso CDate(Format(objPeriodoInicial.EndDate, Me.FORMATFECHA)) <= CDate(Format(objItem.FechaFin, Me.FORMATFECHA))
                     Dim newItem As New ItemTrabajoPlanif(0, objItem.IDItem, objOP.IDOperario, objPeriodoSiguiente.StartDate, objPeriodoSiguiente.EndDate, objPeriodoSiguiente.StartDate, objItem.Texto, objItem.IDOficio, objItem.HorasAsignadas)
                     newItem.FechaInicio = objItem.FechaInicio
                     newItem.FechaFin = objItem.FechaFin
@@ -484,7 +484,7 @@ Partial Public Class Planificador
                 dblAsignadas = dblAsignadas - objItem.HorasAsignadas
                 objPeriodoSiguiente = CType(objOP.Lapses.FindNext(objPeriodoN.EndDate), PeriodoPlanif)
                 objPeriodoInicial = objPeriodoSiguiente
-                While dblAsignadas > 0 And CDate(Format(objPeriodoInicial.EndDate, Me.FORMATFECHA)) <= CDate(Format(objItem.FechaFin, Me.FORMATFECHA))
+                While dblAsignadas > 0 AndAlso Not objPeriodoInicial Is Nothing AndAlso CDate(Format(objPeriodoInicial.EndDate, Me.FORMATFECHA)) <= CDate(Format(objItem.FechaFin, Me.FORMATFECHA))
                     Dim newItem As New ItemTareaPlanif(0, objItem.IDItem, objOP.IDOperario, objPeriodoSiguiente.StartDate, objPeriodoSiguiente.EndDate, objPeriodoSiguiente.StartDate, objItem.Texto, objItem.IDOficio, objItem.HorasAsignadas)
                     newItem.FechaInicio = objItem.FechaInicio
                     newItem.FechaFin = objItem.FechaFin
