@@ -48,6 +48,7 @@ Partial Public Class Planificador
             Do While Not blnDiaEncontrado And _
                 CDate(Format(objPeriodoActual.EndDate, FORMATFECHA)) <= CDate(Format(objItem.FechaFin, FORMATFECHA))
                 objPeriodoFin = CType(objOP.Lapses.FindNext(objPeriodoActual.EndDate), PeriodoPlanif)
+                If objPeriodoFin Is Nothing Then Exit Do
                 If objPeriodoIni Is Nothing Then
                     objPeriodoActual = objPeriodoFin
                     objPeriodoIni = Me.GetPeriodo(objItem, intIDX, objOP, objPeriodoFin)
@@ -71,7 +72,7 @@ Partial Public Class Planificador
                 objPeriodoActual = objPeriodoFin
             End If
 
-            Do While dbHorasAdd > 0 And CDate(Format(objPeriodoActual.EndDate, FORMATFECHA)) <= CDate(Format(objItem.FechaFin, FORMATFECHA))
+            Do While dbHorasAdd > 0 AndAlso Not objPeriodoActual Is Nothing AndAlso CDate(Format(objPeriodoActual.EndDate, FORMATFECHA)) <= CDate(Format(objItem.FechaFin, FORMATFECHA))
                 ' Each extra item takes the remainder as HorasAsignar, and GetPeriodo then
                 ' trims it to the lapse's free hours.
                 objItemOrdenTrabajoAdd = New ItemOrdenTrabajoPlanif(0, objItem.IDItem, objPeriodoFin.StartDate, objPeriodoFin.EndDate, objPeriodoFin.StartDate, objItem.Texto, objItem.IDOficio, objItem.HorasAsignadas, objItem.IDOT)
@@ -83,13 +84,13 @@ Partial Public Class Planificador
                 objItemOrdenTrabajoAdd.HorasAsignar = dbHorasAdd
 
                 objItemOrdenTrabajoAdd.Color = objItem.Color
-                OT.AddItem(objItemOrdenTrabajoAdd)
                 ' The new item spans the whole lapse. Without True, an existing item starting
                 ' or ending with the lapse would be skipped and its hours counted as free.
                 objPeriodoFin = Me.GetPeriodo(objItemOrdenTrabajoAdd, intIDX, objOP, objPeriodoFin, True)
-                ' Only items that found free time are added to the row and reduce the
-                ' remainder. The loop moves to the next lapse either way.
+                ' Only items that found free time are added to the work order and the row and
+                ' reduce the remainder. The loop moves to the next lapse either way.
                 If Not objPeriodoFin Is Nothing Then
+                    OT.AddItem(objItemOrdenTrabajoAdd)
                     dbHorasAdd -= objItemOrdenTrabajoAdd.HorasAsignadas
                     Me.CFControl1.AddItem(objItemOrdenTrabajoAdd, intIDX, True)
                 End If
@@ -154,13 +155,13 @@ Partial Public Class Planificador
                 tsDiferenciaItem = dateFinItem.Subtract(dateIniItem)
                 dbHorasItemsPeriodo += tsDiferenciaItem.Hours + (tsDiferenciaItem.Minutes / 60)
 
-                ' An item starting after the period start pulls the period end back to that
+                ' An item starting after the period start pulls the working end back to that
                 ' start, so O is placed before it. Example: in a lapse from 08:00 to 14:00
                 ' with an item at 12:00–14:00, 4 hours are free, the end becomes 12:00 and O
                 ' starts at 08:00. With the item at 08:00–10:00 instead, the end stays 14:00
                 ' and O starts at 10:00.
                 If PeriodoIni.StartDate < dateIniItem Then
-                    PeriodoIni.EndDate = dateIniItem
+                    dateFin = dateIniItem
                 End If
 
             End If
@@ -171,8 +172,8 @@ Partial Public Class Planificador
         If PeriodoIni Is Nothing OrElse dbHorasDisponibles <= 0 Then
             PeriodoIni = Nothing
         Else
-            If CDate(Format(PeriodoIni.EndDate, FORMATFECHA)) <= CDate(Format(O.FechaFin, FORMATFECHA)) Then
-                O.StartDate = PeriodoIni.EndDate.AddHours(dbHorasDisponibles * -1)
+            If CDate(Format(dateFin, FORMATFECHA)) <= CDate(Format(O.FechaFin, FORMATFECHA)) Then
+                O.StartDate = dateFin.AddHours(dbHorasDisponibles * -1)
                 ' O gets the smaller of the hours to assign and the free hours. Example: 10
                 ' hours to assign with 4 free gives 4 hours, ending 4 hours after the start.
                 If dbHorasAsignar > dbHorasDisponibles Then
