@@ -132,7 +132,9 @@ Public Class CIAjustesOrigenesPlanif
                     Else
                         NombreProceso = "MGEO"
                     End If
-
+                Else
+                    ExpertisApp.GenerateMessage("No existe un Documento a mostrar.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, ExpertisApp.Title)
+                    Exit Sub
                 End If
             Case enumTipoOrigenPlanif.PlanificadoPedido
                 IDDocumento = "IDDocumento"
