@@ -84,6 +84,7 @@ Public Class CIOrdenesACrear
         If Me.Grid.CheckedRecordsCount > 0 Then
             Dim BlnSalirTemp As Boolean = False
             Dim IntOrderProduction() As Integer
+            MBlnAlmacenVacio = False
             ' The grid is read before any prompt. Ok asks for confirmation, a zero or negative
             ' quantity asks whether to go on, and no selection only warns. The
             ' missing-warehouse question comes after that.
