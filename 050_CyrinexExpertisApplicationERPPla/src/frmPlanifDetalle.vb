@@ -25,7 +25,18 @@ Public Class frmPlanifDetalle
         Dim intNecesidad As Double
 
         dt = ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf AlmacenTrabajoFabricacion.ObtenerArticuloAlmacen, Me.TxtArticulo.Text)
-        ' Only the first row is read; with no rows Rows(0) throws.
+        ' Only the first row is read; with no rows the header is left empty.
+        If dt.Rows.Count = 0 Then
+            Me.TxtDenominacion.Text = String.Empty
+            Me.TxtBruto.Text = String.Empty
+            Me.TxtNeto.Text = String.Empty
+            Me.TxtStock.Text = String.Empty
+            Me.TxtEnCurso.Text = String.Empty
+            Me.TxtNecesidad.Text = String.Empty
+            Me.TxtAComprar.Text = String.Empty
+            RefreshGrid()
+            Exit Sub
+        End If
         Me.TxtDenominacion.Text = CStr(dt.Rows(0)("DescArticulo"))
         Me.TxtBruto.Text = CStr(dt.Rows(0)("Bruto"))
         Me.TxtNeto.Text = CStr(dt.Rows(0)("Neto"))
@@ -122,6 +133,7 @@ Public Class frmPlanifDetalle
     End Sub
 
     Private Sub TxtArticulo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtArticulo.Validated
+        Me.StrIDArticulo = Me.TxtArticulo.Text
         CargarCabecera()
     End Sub
 
