@@ -280,6 +280,7 @@ Public Class MntoPrevision
     ''' The current type is passed as the destination type.
     ''' </summary>
     Private Sub GenerarLineasPrevision()
+        If Me.CurrentRow Is Nothing Then Exit Sub
         Dim frmGenerarLineas As New frmGenerarLineas
         frmGenerarLineas.TipoPrevisionDestino = Me.FwiTipoPrevision.Value
         frmGenerarLineas.IdPrevisionBaseForm = Me.CurrentRow("IDPrevision")
