@@ -136,7 +136,6 @@ Partial Public Class MntoPrevisionCTF
 
                                 NewRow("IDCliente") = strCliAnt
                                 NewRow("DescCliente") = Row("DescCliente")
-                                NewRow("ImporteA") = Row("ImporteA")
 
                                 DtGrid.Rows.Add(NewRow)
 
@@ -174,7 +173,6 @@ Partial Public Class MntoPrevisionCTF
 
                                 NewRow("IDZona") = strZonAnt
                                 NewRow("DescZona") = Row("DescZona")
-                                NewRow("ImporteA") = Row("ImporteA")
 
                                 DtGrid.Rows.Add(NewRow)
 
@@ -207,7 +205,6 @@ Partial Public Class MntoPrevisionCTF
                                 NewRow("IDSubFamilia") = strSubFamiliaAnt
                                 NewRow("DescSubFamilia") = Row("DescSubFamilia")
 
-                                NewRow("ImporteA") = Row("ImporteA")
                                 NewRow("PrecioA") = Row("PrecioA")
 
                                 DtGrid.Rows.Add(NewRow)
@@ -240,7 +237,9 @@ Partial Public Class MntoPrevisionCTF
                                 NewRow("IDSubFamilia") = strSubFamiliaAnt
                                 NewRow("DescSubFamilia") = Row("DescSubFamilia")
 
-                                NewRow("ImporteA") = Row("ImporteA")
+                                NewRow("IDFormatoEnvase") = strFormatoEnvaseAnt
+                                NewRow("DescFormatoEnvase") = Row("DescFormatoEnvase")
+
                                 NewRow("PrecioA") = Row("PrecioA")
 
                                 DtGrid.Rows.Add(NewRow)
@@ -343,6 +342,13 @@ Partial Public Class MntoPrevisionCTF
                 strFiltroVar.Add("IDFamilia", FilterOperator.Equal, Nz(Grid.GetValue("IDFamilia"), String.Empty))
                 strFiltroVar.Add("IDSubFamilia", FilterOperator.Equal, Nz(Grid.GetValue("IDSubFamilia"), String.Empty))
 
+            Case enumtpTipoPrevision.FormatoEnvaseCliente
+                strFiltroVar.Add("IDCliente", FilterOperator.Equal, Nz(Grid.GetValue("IDCliente"), String.Empty))
+                strFiltroVar.Add("IDTipo", FilterOperator.Equal, Nz(Grid.GetValue("IDTipo"), String.Empty))
+                strFiltroVar.Add("IDFamilia", FilterOperator.Equal, Nz(Grid.GetValue("IDFamilia"), String.Empty))
+                strFiltroVar.Add("IDSubFamilia", FilterOperator.Equal, Nz(Grid.GetValue("IDSubFamilia"), String.Empty))
+                strFiltroVar.Add("IDFormatoEnvase", FilterOperator.Equal, Nz(Grid.GetValue("IDFormatoEnvase"), String.Empty))
+
         End Select
 
         ' A price edit is copied to every forecast line of the grid row. An empty price is
@@ -395,9 +401,8 @@ Partial Public Class MntoPrevisionCTF
 
             Rows = OPrevLin.Data.Select(strFiltroVar.Compose(New AdoFilterComposer))
 
-            ' Only the first line whose month matches is updated, and the loop stops there.
-            ' Other lines in the same month keep their values, even though the grid showed
-            ' their sum.
+            ' The first line whose month matches takes the new value. Other lines in the
+            ' same month are deleted, so the month keeps the total shown in the grid.
             For intCount As Integer = 0 To Rows.Length - 1
 
                 Dim row As DataRow = Rows(intCount)
@@ -409,7 +414,7 @@ Partial Public Class MntoPrevisionCTF
 
                     ' Clearing a month or setting it to 0 deletes the line instead of storing
                     ' a zero.
-                    If Me.Grid.GetValue(e.Column.ColumnName) Is DBNull.Value OrElse _
+                    If existe OrElse Me.Grid.GetValue(e.Column.ColumnName) Is DBNull.Value OrElse _
                         Me.Grid.GetValue(e.Column.ColumnName) = 0 Then
 
                         row.Delete()
@@ -421,16 +426,15 @@ Partial Public Class MntoPrevisionCTF
                     End If
 
                     existe = True
-                    Exit For
 
                 End If
             Next
 
             ' If no line exists for that month, a new one is created. Its year is taken from
-            ' the forecast date field.
+            ' the forecast date field, or from the current date when that field is empty.
             If Not existe Then
 
-                Dim anno As Integer
+                Dim anno As Integer = Date.Today.Year
 
                 If Not IsDBNull(FwiFechaPrevision.Value) Then
                     Dim fecha As Date = FwiFechaPrevision.Value
@@ -462,7 +466,7 @@ Partial Public Class MntoPrevisionCTF
 
             tpPrev = CInt(CmbTipoPrevision.Value)
 
-            Dim ActId As String, ActCli As String, ActFam As String, ActSFam As String, ActZon As String, ActTipo As String
+            Dim ActId As String, ActCli As String, ActFam As String, ActSFam As String, ActZon As String, ActTipo As String, ActFmt As String
 
             Select Case tpPrev
                 Case enumtpTipoPrevision.Articulo
@@ -483,6 +487,14 @@ Partial Public Class MntoPrevisionCTF
                     If Length(Grid.GetValue("IDSubFamilia")) > 0 Then
                         ActSFam = CStr(Grid.GetValue("IDSubFamilia"))
                     End If
+                Case enumtpTipoPrevision.FormatoEnvaseCliente
+                    ActCli = CStr(Grid.GetValue("IDCliente"))
+                    ActTipo = CStr(Grid.GetValue("IDTipo"))
+                    ActFam = CStr(Grid.GetValue("IDFamilia"))
+                    If Length(Grid.GetValue("IDSubFamilia")) > 0 Then
+                        ActSFam = CStr(Grid.GetValue("IDSubFamilia"))
+                    End If
+                    ActFmt = CStr(Grid.GetValue("IDFormatoEnvase"))
             End Select
 
             ' The price of the grid row is copied onto the new line. An empty price gives 0.
@@ -514,6 +526,13 @@ Partial Public Class MntoPrevisionCTF
                     dr("IDTipo") = ActTipo
                     dr("IDSubFamilia") = ActSFam
                     dr("ImporteA") = dblQ
+                Case enumtpTipoPrevision.FormatoEnvaseCliente
+                    dr("IDCliente") = ActCli
+                    dr("IDFamilia") = ActFam
+                    dr("IDTipo") = ActTipo
+                    dr("IDSubFamilia") = ActSFam
+                    dr("IDFormatoEnvase") = ActFmt
+                    dr("ImporteA") = dblQ
             End Select
 
             dr("PrecioA") = Precio
@@ -543,6 +562,7 @@ Partial Public Class MntoPrevisionCTF
         Dim DialogOptionsCTF As New frmOpcionesCTF
         DialogOptionsCTF.Options = _Options
         DialogOptionsCTF.ShowDialog()
+        DialogOptionsCTF.Dispose()
     End Sub
 
     ' Si necesito generar líneas de previsión ...
