@@ -31,11 +31,11 @@ Partial Public Class MntoPrevisionCTF
             Grid.Columns("DescCliente").Visible = False
             filter.Add("IDCliente", , fwiCliente.Text)
         Else
-            ' This relies on the enum's numeric order: every forecast type whose value is above
+            ' This relies on the enum's numeric order: every forecast type whose value is at or above
             ' TotalSemanaArticulo restores the client columns. Reordering or inserting enum
             ' members changes which types show them.
             If CmbTipoPrevision.Value = enumtpTipoPrevision.ClienteSemana OrElse _
-                CmbTipoPrevision.Value > enumtpTipoPrevision.TotalSemanaArticulo OrElse _
+                CmbTipoPrevision.Value >= enumtpTipoPrevision.TotalSemanaArticulo OrElse _
                 CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente Then
                 Grid.Columns("IDCliente").Visible = True
                 Grid.Columns("DescCliente").Visible = True
@@ -50,7 +50,8 @@ Partial Public Class MntoPrevisionCTF
         Else
             ' When a criterion is cleared, its columns come back only for forecast types whose
             ' layout includes them. Otherwise their visibility stays as it was.
-            If CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente Then
+            If CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente OrElse _
+                CmbTipoPrevision.Value = enumtpTipoPrevision.Previsionfam_cli Then
                 Grid.Columns("IDTipo").Visible = True
                 Grid.Columns("DescTipo").Visible = True
             End If
@@ -61,7 +62,8 @@ Partial Public Class MntoPrevisionCTF
             Grid.Columns("DescFamilia").Visible = False
             filter.Add("IDFamilia", , fwiFamilia.Text)
         Else
-            If CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente Then
+            If CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente OrElse _
+                CmbTipoPrevision.Value = enumtpTipoPrevision.Previsionfam_cli Then
                 Grid.Columns("IDFamilia").Visible = True
                 Grid.Columns("DescFamilia").Visible = True
             End If
@@ -98,7 +100,8 @@ Partial Public Class MntoPrevisionCTF
             Grid.Columns("DescSubFamilia").Visible = False
             filter.Add("IDSubFamilia", , fwiIDSubFamilia.Text)
         Else
-            If CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente Then
+            If CmbTipoPrevision.Value = enumtpTipoPrevision.TotalTipoArticuloCliente OrElse _
+                CmbTipoPrevision.Value = enumtpTipoPrevision.Previsionfam_cli Then
                 Grid.Columns("IDSubFamilia").Visible = True
                 Grid.Columns("DescSubFamilia").Visible = True
             End If
@@ -287,8 +290,8 @@ Partial Public Class MntoPrevisionCTF
                     .Columns("IDFormatoEnvase").Visible = False
                     .Columns("DescFormatoEnvase").Visible = False
 
-                ' This case does not set IDFormatoEnvase or DescFormatoEnvase, so those columns
-                ' keep whatever state the previous layout left them in.
+                ' This case hides IDFormatoEnvase and DescFormatoEnvase, since its layout does
+                ' not use them.
                 Case enumtpTipoPrevision.TotalTipoArticuloCliente
                     .Columns("IDArticulo").Visible = False
                     .Columns("DescArticulo").Visible = False
@@ -303,6 +306,8 @@ Partial Public Class MntoPrevisionCTF
                     .Columns("IDSubFamilia").Visible = True
                     .Columns("DescSubFamilia").Visible = True
                     .Columns("TT").Visible = True
+                    .Columns("IDFormatoEnvase").Visible = False
+                    .Columns("DescFormatoEnvase").Visible = False
 
                 Case enumtpTipoPrevision.Previsionfam_cli
                     .Columns("IDArticulo").Visible = False
