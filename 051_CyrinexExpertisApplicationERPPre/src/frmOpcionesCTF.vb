@@ -48,11 +48,11 @@ Public Class frmOpcionesCTF
             Me._Options = Value
             Me.rbLineal.Checked = Value.lineal
             Me.rbHistorico.Checked = Not Value.lineal
-            Me.Proporcional.Checked = Value.Proporcional
             Dim i As Integer
             For i = 0 To aCtls.Length - 1
                 aCtls(i).Value = Value.m(i)
             Next
+            Me.Proporcional.Checked = Value.Proporcional
             Me.frmLineal.Enabled = Me.rbLineal.Checked
         End Set
     End Property
