@@ -337,7 +337,7 @@ Public Class MntoPrograma
     End Sub
 
     Protected Overridable Sub advIDCentroGestion_SelectionChanged(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.AdvSearchSelectionChangedEventArgs) Handles advIDCentroGestion.SelectionChanged
-        If Not e.Selected.Rows(0) Is Nothing Then
+        If Not e.Selected Is Nothing AndAlso e.Selected.Rows.Count > 0 Then
             Dim clsAlmacen As New Cyrinex.Expertis.Business.Negocio.Almacen
             Dim filtros As Filter = New Filter
             Dim dttAlmacen As DataTable
@@ -656,7 +656,7 @@ Public Class MntoPrograma
 
             For Each dtrPedido As DataRow In dttPedidos.Rows
                 'si no existe el pedido ya en el Treeview
-                If InStr(strAuxIDPedidos, dtrPedido("IDPedido"), CompareMethod.Text) = 0 Then
+                If InStr("," & strAuxIDPedidos & ",", "," & dtrPedido("IDPedido") & ",", CompareMethod.Text) = 0 Then
                     'añadimos el pedido
                     If Length(strAuxIDPedidos) > 0 Then
                         strAuxIDPedidos &= ","
