@@ -76,10 +76,10 @@ Public Class frmDetalleReparto
 
         mRow = Row
 
-        If Not mIDOrigen.HasValue Then
+        If Not mIDOrigen.HasValue AndAlso Not mRow Is Nothing Then
             mIDOrigen = mRow("IDOrigen")
         End If
-        If Not mFecha.HasValue Then
+        If Not mFecha.HasValue AndAlso Not mRow Is Nothing Then
             mFecha = mRow("Fecha")
         End If
 
