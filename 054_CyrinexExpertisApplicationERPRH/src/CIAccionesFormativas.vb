@@ -70,7 +70,7 @@ Public Class CIAccionesFormativas
         If [Global].Length(advIdGrupoFormacion.Text) > 0 And [Global].Length(cboAño.Value) > 0 Then
             ' With no rows in the grid the copy does nothing and shows no message.
             If Grid.RowCount > 0 Then
-                Dim frmAccion As New frmCopiaAccionFormativa
+                Using frmAccion As New frmCopiaAccionFormativa
 
                 'Call the new window 
                 frmAccion.AccionesMasivas = True
@@ -96,6 +96,7 @@ Public Class CIAccionesFormativas
                 Else
                     ExpertisApp.GenerateMessage("Proceso cancelado.")
                 End If
+                End Using
             End If
         Else
             ExpertisApp.GenerateMessage("Debe introducir un Grupo Formación y un Año.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
