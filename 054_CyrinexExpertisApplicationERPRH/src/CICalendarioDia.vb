@@ -26,7 +26,8 @@ Public Class CICalendarioDia
     ''' <summary>
     ''' Restoring the default dates keeps the next query from being cancelled.
     ''' </summary>
-    Private Sub CICalendarioDia_FilterClearing(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FilterClearing
+    Protected Overrides Sub OnFilterClearing(ByVal e As System.EventArgs)
+        MyBase.OnFilterClearing(e)
         InitFilterCriteria()
     End Sub
     Private Sub clbFechaDesde_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles clbFechaDesde.Validating
