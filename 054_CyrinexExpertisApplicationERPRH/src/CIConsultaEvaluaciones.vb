@@ -66,6 +66,7 @@ Public Class CIConsultaEvaluaciones
             Else
                 ExpertisApp.GenerateMessage("Operación de cierre cancelada.")
             End If
+            frmFechacierre.Dispose()
 
             ' 3) Desmarcar los registros chequeados
             Me.Grid.UnCheckAllRecords()
