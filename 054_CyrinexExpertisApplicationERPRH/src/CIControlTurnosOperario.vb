@@ -76,6 +76,8 @@ Partial Public Class CIControlTurnosOperario
             UIExpertisApp.GenerateMessage("Tiene registros pendientes de guardar.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         ElseIf Length(cboAño.Value) = 0 Then
             UIExpertisApp.GenerateMessage("Es obligatorio seleccionar un año antes de filtrar.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf Length(cboMes.Value) = 0 Then
+            UIExpertisApp.GenerateMessage("Es obligatorio seleccionar un mes antes de filtrar.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             ADDGridColumns()
             CargarDatos()
@@ -367,11 +369,12 @@ Partial Public Class CIControlTurnosOperario
                 Case Keys.F9
                     Dim mDt As DataTable
                     ' GetChanges returns Nothing when no row has changed, hence the check below.
-                    mDt = mdtDatos.GetChanges
+                    If Not mdtDatos Is Nothing Then mDt = mdtDatos.GetChanges
 
                     If Not mDt Is Nothing AndAlso mDt.Rows.Count > 0 Then
                         Dim mBTurnos As New Cyrinex.Expertis.Business.General.CalendarioOperario
                         mBTurnos.Update(mDt)
+                        mdtDatos.AcceptChanges()
                     End If
 
                 Case Keys.F10
