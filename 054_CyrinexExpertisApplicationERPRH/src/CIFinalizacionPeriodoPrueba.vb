@@ -15,8 +15,8 @@ Partial Public Class CIFinalizacionPeriodoPrueba
     End Sub
 
     Private Sub InitFilterCriteria()
-        Me.cbxInicio.Value = Date.Now
-        ' The window runs from now to 15 days ahead. Opened on day N, it lists probation periods
+        Me.cbxInicio.Value = Date.Today
+        ' The window runs from the start of today to 15 days ahead. Opened on day N, it lists probation periods
         ' ending between day N and day N+15.
         Me.cbxFin.Value = Date.Now.AddDays(15)
         Me.txtTexto.Text = ExpertisApp.Traslate("FINALIZACION DEL PERIODO DE PRUEBA ENTRE " + Me.cbxInicio.Value + "  Y  " + Me.cbxFin.Value)
