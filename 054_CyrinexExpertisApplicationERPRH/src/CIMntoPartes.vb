@@ -147,7 +147,7 @@ Public Class CIMntoPartes
         InitFilterCriteria()
     End Sub
 
-    Private Sub TabConSinBaja_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabConSinBaja.Click
+    Private Sub TabConSinBaja_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabConSinBaja.Click, TabConSinBaja.SelectedTabChanged
         Select Case TabConSinBaja.SelectedTab.Key
             Case "ConBaja"
                 Me.mGridSelec = Me.GridConBaja
