@@ -34,7 +34,7 @@ Public Class CIPermisosSolapasOp
             If bAddRol Then dtNewRoles.ImportRow(drRole)
         Next
         If dtNewRoles.Rows.Count > 0 Then
-            Dim frmRoles As New frmADDRolSolapasOp
+            Using frmRoles As New frmADDRolSolapasOp
             frmRoles.Roles = dtNewRoles
             If frmRoles.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of Guid, Boolean)(AddressOf Lornezo.Business.RH.RHRolSolapaOperario.ADDRol, frmRoles.cbxIDGrupo.Value) Then
@@ -43,6 +43,7 @@ Public Class CIPermisosSolapasOp
                     Me.Execute()
                 End If
             End If
+            End Using
         Else
             Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("Ya están agregados todos los posibles Roles.")
         End If
