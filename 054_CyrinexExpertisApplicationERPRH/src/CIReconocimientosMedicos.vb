@@ -96,7 +96,7 @@ Public Class CIReconocimientosMedicos
         Dim dr As DataRow = advIdEmpresa.SelectedRow
         ' With no company chosen the section search returns no rows, so a section can only be
         ' picked after a company.
-        If Length(dr("IdEmpresa")) > 0 Then
+        If Not dr Is Nothing AndAlso Length(dr("IdEmpresa")) > 0 Then
             e.Filter.Add(New StringFilterItem("IDEmpresa", dr("IDEmpresa")))
         Else
             e.Filter.Add(New NoRowsFilterItem)
