@@ -45,7 +45,7 @@ Public Class CIRiesgosOficio
                 ExpertisApp.GenerateMessage("No se ha seleccionado ninguna acción.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
 
-                Dim frmCierreEvals As New frmCierreEvaluaciones
+                Using frmCierreEvals As New frmCierreEvaluaciones
                 frmCierreEvals.ShowDialog()
 
                 ' Any result other than OK from the date dialog cancels, so nothing is written
@@ -91,6 +91,7 @@ Public Class CIRiesgosOficio
                 Else
                     ExpertisApp.GenerateMessage("Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+                End Using
 
             End If
         Catch ex As Exception
