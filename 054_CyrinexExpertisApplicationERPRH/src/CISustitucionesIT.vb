@@ -118,6 +118,7 @@ Public Class CISustitucionesIT
 
         Else
             UI.ExpertisApp.GenerateMessage("Es obligatorio filtrar por un año.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            e.Cancel = True
         End If
 
     End Sub
