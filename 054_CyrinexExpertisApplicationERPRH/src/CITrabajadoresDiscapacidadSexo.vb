@@ -73,7 +73,7 @@ Public Class CITrabajadoresDiscapacidadSexo
 
     End Sub
 
-    Private Sub CIEmpresaDiscapacidadSexo_FilterClearing(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FilterClearing
+    Protected Overrides Sub OnFilterClearing(ByVal e As System.EventArgs)
         MyBase.OnFilterClearing(e)
         ' Restores the current year and month after the base clears the filter, so the next query
         ' is not cancelled for empty combos.
