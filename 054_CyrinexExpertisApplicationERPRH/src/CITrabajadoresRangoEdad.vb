@@ -213,8 +213,16 @@ Public Class CITrabajadoresRangoEdad
 
         Dim ejecutar As Boolean = True
 
-        ' Confirmation is asked only when the grid already shows rows.
-        If Grid.RowCount > 0 Then
+        ' Confirmation is asked only when data is already stored for the chosen month.
+        Dim fltrDatos As New Filter
+        If Length(advIdEmpresa.Text) > 0 Then
+            fltrDatos.Add("IDEmpresa", , advIdEmpresa.Text)
+        End If
+        fltrDatos.Add("Año", , cboAño.Value)
+        fltrDatos.Add("Mes", , cboMes.Value)
+        Dim hayDatos As Boolean = New RHEmpresaRangoEdad().Filter(CType(Nothing, IFilter), Nothing, Nothing).Select(fltrDatos.Compose(New AdoFilterComposer)).Length > 0
+
+        If hayDatos Then
             ' Ya existen datos para el ejercicio seleccionado
             If ExpertisApp.GenerateMessage("Se borrarán los datos existentes para el mes y año seleccionado. ¿Desea continuar?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                 ejecutar = False
@@ -227,9 +235,9 @@ Public Class CITrabajadoresRangoEdad
             ' Concatenating String.Empty turns a Nothing text into an empty string before it
             ' reaches the task.
             Dim dinfo As New RHEmpresaRangoEdad.datainfoContratosRangoEdad(advIdEmpresa.Text & String.Empty, CInt(cboAño.Value), CInt(cboMes.Value))
-            ' This flag follows the same test as the confirmation. It depends on the rows shown by
-            ' the last query, not on what is stored for the chosen month.
-            dinfo.BorrarDatosExistentes = (Grid.RowCount > 0)
+            ' This flag follows the same test as the confirmation. It depends on what is stored
+            ' for the chosen month, not on the rows shown by the last query.
+            dinfo.BorrarDatosExistentes = hayDatos
 
             ExpertisApp.ExecuteTask(Of RHEmpresaRangoEdad.datainfoContratosRangoEdad)(teci, dinfo)
 
