@@ -80,7 +80,7 @@ Public Class MntoCategoria
                             strObservaciones = General.AbrirObservaciones(.Value(hty.Key) & String.Empty, "", False)
                             ' Writing back only when the text changed leaves the row untouched if
                             ' the editor closes with no edit.
-                            If .Value(hty.Key) & String.Empty <> strObservaciones Then .SetValue(hty.Key, strObservaciones)
+                            If Not String.Equals(.Value(hty.Key) & String.Empty, strObservaciones, System.StringComparison.Ordinal) Then .SetValue(hty.Key, strObservaciones)
                     End Select
                 End If
             End If
