@@ -96,6 +96,7 @@ Public Class GrafOrganigrama
         Dim AreaHeight, AreaWidth, AreaBaseWidth As Integer
 
         Dim Distancia As Integer = 10
+        Dim AreaLeft As Integer = Distancia
 
         AreaHeight = PaintPnl.ClientRectangle.Height - Distancia * 2
         AreaWidth = PaintPnl.ClientRectangle.Width - Distancia * 2
@@ -104,7 +105,10 @@ Public Class GrafOrganigrama
         ' Labels from the previous drawing are removed before the navigated record is drawn.
         For Each lblCP In aLabels
             PaintPnl.Controls.Remove(lblCP)
+            RemoveHandler lblCP.MouseUp, AddressOf Me.lblOficio_MouseUp
+            lblCP.Dispose()
         Next
+        aLabels = New System.Windows.Forms.Label(-1) {}
         aLines.Clear()
         aText.Clear()
 
@@ -121,6 +125,7 @@ Public Class GrafOrganigrama
                     dv.RowFilter = New StringFilterItem("IDDependeDe", drv.Row("IDOperario")).Compose(New AdoFilterComposer)
                     ' Only top-level operarios with at least one subordinate are drawn.
                     If dv.Count > 0 Then
+                        AreaWidth = PaintPnl.ClientRectangle.Width - Distancia * 2
                         anchuraBase = fAnchura(drv.Row("IDOperario"), Me.ndOperarios.Data, prfMax, 0) * 2
 
                         ' Fits 2×leaves slots of width iCP with a 10 px gap before, between and
@@ -143,7 +148,8 @@ Public Class GrafOrganigrama
                         End If
 
                         AreaBaseWidth = iCP * 0.5
-                        PintarNodo(drv.Row("IDOperario"), Distancia, Distancia, iCP, AreaBaseWidth, AreaWidth)
+                        PintarNodo(drv.Row("IDOperario"), AreaLeft, Distancia, iCP, AreaBaseWidth, AreaWidth)
+                        AreaLeft += AreaWidth
                     End If
                 Next
             End If
@@ -178,7 +184,9 @@ Public Class GrafOrganigrama
 
         dtAux = CStr(drwS(0)!DescOficio).ToUpper & vbCrLf & drwS(0)!DescOperario
 
-        colorLabel = Nz(System.Drawing.ColorTranslator.FromWin32(CInt(drwS(0)!Color)), Color.Salmon)
+        If Not IsDBNull(drwS(0)!Color) Then
+            colorLabel = System.Drawing.ColorTranslator.FromWin32(CInt(drwS(0)!Color))
+        End If
 
         With lblCP
             i = intLeft + (intAreaWidth - intWidth) / 2
@@ -306,6 +314,7 @@ Public Class GrafOrganigrama
         For Each PaintText In aText
             g.DrawString(PaintText.Text, PaintPnl.Font, Brushes.Black, PaintText.p)
         Next
+        myPen.Dispose()
     End Sub
 
     Private Sub lblOficio_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
