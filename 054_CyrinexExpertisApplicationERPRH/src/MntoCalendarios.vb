@@ -20,13 +20,14 @@ Public Class MntoCalendarios
     End Sub
 
     Private Sub ADDCalendario1_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles ADDCalendario1.Click
-        Dim f As New frmADDCalendarioReferencia
-        ' The calendar is created only when the dialog returns OK, from the dialog's ConfigCopia.
-        ' The requery makes it appear in the grid.
-        If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ExpertisApp.ExecuteTask(Of dataADDCalendarioReferenciaAno)(AddressOf CalendarioReferencia.NuevoCalendarioReferencia, f.ConfigCopia)
-            Me.Requery.InvokeOnClick()
-        End If
+        Using f As New frmADDCalendarioReferencia
+            ' The calendar is created only when the dialog returns OK, from the dialog's ConfigCopia.
+            ' The requery makes it appear in the grid.
+            If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ExpertisApp.ExecuteTask(Of dataADDCalendarioReferenciaAno)(AddressOf CalendarioReferencia.NuevoCalendarioReferencia, f.ConfigCopia)
+                Me.Requery.InvokeOnClick()
+            End If
+        End Using
     End Sub
     Private Sub Grid_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles Grid.EditingCell
         Select Case e.Column.Key
