@@ -41,8 +41,12 @@ Public Class MntoEmpresaSeccion
         Dim aDr() As DataRow
 
         ' Uses the first company flagged EmpresaMatriz = 1 among the loaded rows; with none,
-        ' aDr(0) raises an exception before the chart opens.
+        ' the chart has no root company to draw, so it is not opened.
         aDr = CType(Me.Grid.DataSource, DataTable).Select("EmpresaMatriz = 1")
+        If aDr.Length = 0 Then
+            ExpertisApp.GenerateMessage("No existe ninguna empresa matriz.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         FrmOrg.IDEmpresa = CType(aDr(0).Item("IDEmpresa"), String)
         FrmOrg.ShowDialog()
     End Sub
