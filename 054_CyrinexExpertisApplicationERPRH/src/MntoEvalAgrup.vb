@@ -57,6 +57,9 @@ Public Class MntoEvalAgrup
                 ' Called directly rather than relying on the Row assignment to raise
                 ' SelectionChanged.
                 Me.GridEvalTipoFactor_SelectionChanged(Me.GridEvalTipoFactor, New System.EventArgs)
+            Else
+                Me.GridEvalFactor.DataSource = Nothing
+                Me.GridEvalValor.DataSource = Nothing
             End If
         End If
     End Sub
@@ -78,6 +81,8 @@ Public Class MntoEvalAgrup
                 If Me.GridEvalFactor.RowCount > 0 Then
                     Me.GridEvalFactor.Row = 0
                     Me.GridEvalFactor_SelectionChanged(Me.GridEvalFactor, New System.EventArgs)
+                Else
+                    Me.GridEvalValor.DataSource = Nothing
                 End If
             Else
                 Me.GridEvalFactor.DataSource = Nothing
