@@ -403,13 +403,14 @@ Public Class MntoEvalAgrupEmpresa
                 ' Cancelling that dialog leaves through Exit Try, so no copy and no navigation
                 ' happen.
                 If Length(advIDEmpresa.Text) = 0 Then
-                    Dim frmNuevaEmpresa As New frmNuevaEmpresa
-                    If frmNuevaEmpresa.ShowDialog() = DialogResult.OK Then
-                        IDEmpresa = frmNuevaEmpresa.advIDEmpresa.Text
-                    Else
-                        Engine.UI.ExpertisApp.GenerateMessage("Copia cancelada.", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        Exit Try
-                    End If
+                    Using frmNuevaEmpresa As New frmNuevaEmpresa
+                        If frmNuevaEmpresa.ShowDialog() = DialogResult.OK Then
+                            IDEmpresa = frmNuevaEmpresa.advIDEmpresa.Text
+                        Else
+                            Engine.UI.ExpertisApp.GenerateMessage("Copia cancelada.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            Exit Try
+                        End If
+                    End Using
                 Else
                     IDEmpresa = advIDEmpresa.Text
                 End If
