@@ -264,7 +264,7 @@ Public Class MntoEvaluacionRiesgosOficio
         With Me.GridEvalOficioDetalle
             Select Case e.Column.Key
                 Case "Descripcion", "DescAccion"
-                    Dim bModificable As Boolean = Me.GridEvalOficioRevision.Value("Estado") = enumModificable.Modificado
+                    Dim bModificable As Boolean = Me.GridEvalOficioRevision.Value("Estado") = enumModificable.Borrador
                     ' Concatenating String.Empty turns a null cell into an empty string. The value
                     ' is written back only when the editor changed it, so an unchanged note does
                     ' not dirty the row.
