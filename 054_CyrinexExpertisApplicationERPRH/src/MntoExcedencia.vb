@@ -239,7 +239,7 @@ Public Class MntoExcedencia
 
             ' Only a real end date that differs from the stored original triggers the question.
             ' Revalidating an already saved date never asks again.
-            If [Global].Length(cbxFechaFinReal.Value) > 0 AndAlso [Global].Nz(CurrentRow("FechaFinReal", DataRowVersion.Original), Nothing) <> cbxFechaFinReal.Value Then
+            If [Global].Length(cbxFechaFinReal.Value) > 0 AndAlso [Global].Nz(If(CurrentRow.HasVersion(DataRowVersion.Original), CurrentRow("FechaFinReal", DataRowVersion.Original), Nothing), Nothing) <> cbxFechaFinReal.Value Then
                 If ExpertisApp.GenerateMessage("¿Desea reincorporarse a la empresa en la que tuvo la excedencia?", _
                                                MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     dv = New DataView(ndContratos.Data.Copy)
@@ -247,7 +247,7 @@ Public Class MntoExcedencia
 
                     ' The blocking check only applies when the active contract is a different one
                     ' from the contract this leave belongs to.
-                    If CurrentRow("IDOPContrato") <> dv(0)("IDOPContrato") Then
+                    If dv.Count > 0 AndAlso CurrentRow("IDOPContrato") <> dv(0)("IDOPContrato") Then
                         strEstado = ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf RHEstadoContrato.EstadoDelEstado, CType(dv(0)("IDEstado"), String))
                         ' When EstadoDelEstado returns 1, the edit is cancelled and the message
                         ' about the other active contract is shown.
@@ -257,7 +257,7 @@ Public Class MntoExcedencia
                             e.Cancel = True
                             ' Puts the saved date back so the control does not keep the rejected
                             ' value.
-                            cbxFechaFinReal.Value = CurrentRow("FechaFinReal", DataRowVersion.Original)
+                            cbxFechaFinReal.Value = If(CurrentRow.HasVersion(DataRowVersion.Original), CurrentRow("FechaFinReal", DataRowVersion.Original), Nothing)
                         End If
                     End If
 
@@ -282,7 +282,7 @@ Public Class MntoExcedencia
     End Sub
 
     Private Sub MntoExcedencia_BusinessCalling(ByVal sender As Object, ByVal e As Engine.UI.BusinessCallingEventArgs) Handles Me.BusinessCalling
-        If Not ndContratos.Data Is Nothing AndAlso ndContratos.Data.Rows.Count > 0 Then
+        If Not ndContratos.Data Is Nothing AndAlso ndContratos.Data.Rows.Count > 0 AndAlso Not ndContratos.Row Is Nothing Then
             ' Passes the contract's Excedencia value to the business layer with every call.
             e.Data.Context("Excedencia") = ndContratos.Row("Excedencia")
         End If
