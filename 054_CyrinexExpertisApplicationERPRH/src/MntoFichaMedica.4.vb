@@ -163,6 +163,7 @@ Partial Public Class MntoFichaMedica
         ' Only the first selected row is read. Tipo 0 opens the accident form and any other
         ' value opens the non-accident form. Both forms are filtered by the row's
         ' IdOperarioIT.
+        If Me.GridIT.SelectedRows Is Nothing OrElse Me.GridIT.SelectedRows.Rows.Count = 0 Then Exit Sub
         If Me.GridIT.SelectedRows.Rows(0).Item("Tipo") = 0 Then
             Dim frm As New frmITAccidente
             Dim fFiltro As New Engine.Filter()
@@ -197,6 +198,7 @@ Partial Public Class MntoFichaMedica
                 Me.ulEdad.Text = General.Edad(e.Selected.Rows(0).Item("FechaNacimiento"))
             Else
                 Me.ulbFechaNacimiento.Text = String.Empty
+                Me.ulEdad.Text = String.Empty
             End If
 
             ' The photo is fetched by the selected employee's code. When none comes back, the
