@@ -100,7 +100,7 @@ Partial Public Class MntoFichaMedica
                 If Not IsNothing(Column) Then
                     Select Case Column.Key
                         Case "Resultado"
-                            Valor = General.AbrirObservaciones(.Value(Column.Key) & String.Empty, Column.Key, False)
+                            Valor = General.AbrirObservaciones(.Value(Column.Key) & String.Empty, Column.Caption, False)
                             If .Value(Column.Key) & String.Empty <> Valor Then .SetValue(Column.Key, Valor)
                     End Select
                 End If
