@@ -506,7 +506,11 @@ Partial Public Class MntoFichaTrabajador
             strFileName = dlgOpenFile.FileName
             ' The dialog is disposed once the file name has been read; it is not used again.
             dlgOpenFile.Dispose()
-            PicFoto.Image = New Bitmap(strFileName)
+            Dim imgAnterior As Image = PicFoto.Image
+            Using bmpArchivo As New Bitmap(strFileName)
+                PicFoto.Image = New Bitmap(bmpArchivo)
+            End Using
+            If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             Dim memImage As New MemoryStream
             ' The picture is re-encoded as BMP whatever the source format was, so JPG files are
             ' stored as BMP bytes.
@@ -516,6 +520,7 @@ Partial Public Class MntoFichaTrabajador
             Dim dr As DataRow = ndFoto.Data.NewRow
             dr.Item("IDOperario") = Me.CurrentRow("IDOperario")
             dr.Item("Foto") = memImage.GetBuffer
+            memImage.Dispose()
             ' A copy of the new row's values is appended. Any photo row already in the table
             ' stays, so this does not replace an existing photo.
             ndFoto.Data.Rows.Add(dr.ItemArray)
@@ -593,7 +598,7 @@ Partial Public Class MntoFichaTrabajador
             End If
 
             If Not errorValidacion Then
-                Dim frm As New frmNuevoContrato
+                Using frm As New frmNuevoContrato
                 ' Concatenating String.Empty turns DBNull into an empty string, so CStr never
                 ' receives a null field.
                 frm.NuevaContratacion(CStr(Me.CurrentRow("IDOperario") & String.Empty), _
@@ -617,6 +622,7 @@ Partial Public Class MntoFichaTrabajador
                     If Length(frm.IDOficio) > 0 Then Me.CurrentRow("IDOficio") = frm.IDOficio
                     UpdateData(True)
                 End If
+                End Using
             End If
         End If
     End Sub
