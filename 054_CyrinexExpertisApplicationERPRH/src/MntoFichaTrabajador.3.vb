@@ -162,7 +162,12 @@ Partial Public Class MntoFichaTrabajador
         Me.ToolBar.Commands.Item("TipoFiltro").Text = "Candidatos"
         'Nuevo Filter para casos especiales.
         'Se cambia la lista de Candidatos
-        Me.FilterCriteria = New BooleanFilterItem("Candidato", True)
+        Dim oFilter As New Filter
+        If Not fSeguridad Is Nothing AndAlso fSeguridad.Count > 0 Then
+            oFilter.Add(fSeguridad)
+        End If
+        oFilter.Add(New BooleanFilterItem("Candidato", True))
+        Me.FilterCriteria = oFilter
 
         Me.btnTrabajadores.Checked = Janus.Windows.UI.InheritableBoolean.False
         Me.btnCandidatos.Checked = Janus.Windows.UI.InheritableBoolean.True
