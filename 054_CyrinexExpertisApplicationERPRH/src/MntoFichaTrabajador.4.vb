@@ -314,7 +314,7 @@ Partial Public Class MntoFichaTrabajador
 
         ' Situation details are restricted to the Estado of the selected situation row when it
         ' has one.
-        If Engine.Length(drSearch("Estado")) > 0 Then
+        If Not drSearch Is Nothing AndAlso Engine.Length(drSearch("Estado")) > 0 Then
             e.Filter.Add(New StringFilterItem("Estado", drSearch("Estado")))
         End If
 
