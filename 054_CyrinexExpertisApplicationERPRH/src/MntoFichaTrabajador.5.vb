@@ -398,9 +398,13 @@ Partial Public Class MntoFichaTrabajador
                     If CType(e.Data, Dictionary(Of String, Object)).ContainsKey("ErrorContratoSS") AndAlso Length(e.Data("ErrorContratoSS")) > 0 Then
                         ExpertisApp.GenerateMessage(ExpertisApp.Traslate(e.Data("ErrorContratoSS")), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         ' A contract code rejected by the business layer is put back to the
-                        ' value the contract row held when loaded, so the wrong code is not
-                        ' kept for saving.
-                        advIDContratoSS.Text = ndContratos.Row("IDContratoSS", DataRowVersion.Original)
+                        ' value the contract row held when loaded, or cleared on a new row, so
+                        ' the wrong code is not kept for saving.
+                        If ndContratos.Row.HasVersion(DataRowVersion.Original) Then
+                            advIDContratoSS.Text = ndContratos.Row("IDContratoSS", DataRowVersion.Original)
+                        Else
+                            advIDContratoSS.Text = String.Empty
+                        End If
                     End If
 
                     ' The situation is copied only when one is returned; an empty value leaves
