@@ -26,10 +26,7 @@ Partial Public Class MntoFichaTrabajador
 				If dv.Count > 0 Then
 					Dim strListaIDDepende As String = String.Empty
 					For Each drv As DataRowView In dv
-						dv.RowFilter = (New StringFilterItem("IDDependeDe", drv.Row.Item("IDOperario"))).Compose(New AdoFilterComposer)
-						If dv.Count > 0 Then
-							Me.OperariosDependientes(drv.Row.Item("IDOperario"), drv.Row.Item("DescOperario") & String.Empty, strListaIDDepende)
-						End If
+						Me.OperariosDependientes(drv.Row.Item("IDOperario"), drv.Row.Item("DescOperario") & String.Empty, strListaIDDepende)
 					Next
 					' Wrapping in asterisks stops a partial ID from matching: "*12*" will not
 					' match inside "*123*". The comparison ignores case.
@@ -49,7 +46,7 @@ Partial Public Class MntoFichaTrabajador
 		dv.RowFilter = (New StringFilterItem("IDDependeDe", IDOperario)).Compose(New AdoFilterComposer)
 		If dv.Count > 0 Then
 			For Each drv As DataRowView In dv
-				Me.OperariosDependientes(drv.Row.Item("IDOperario"), drv.Row.Item("DescOperario"), strListaIDDepende)
+				Me.OperariosDependientes(drv.Row.Item("IDOperario"), drv.Row.Item("DescOperario") & String.Empty, strListaIDDepende)
 			Next
 		End If
 	End Sub
@@ -74,10 +71,13 @@ Partial Public Class MntoFichaTrabajador
 
 	Protected Overridable Sub MandarEmail(ByVal strEmail As String)
 		Me.Cursor = Cursors.WaitCursor
-		Dim psi As New System.Diagnostics.ProcessStartInfo("Mailto:" & strEmail)
-		psi.UseShellExecute = True
-		Call System.Diagnostics.Process.Start(psi)
-		Me.Cursor = Cursors.Default
+		Try
+			Dim psi As New System.Diagnostics.ProcessStartInfo("Mailto:" & strEmail)
+			psi.UseShellExecute = True
+			Call System.Diagnostics.Process.Start(psi)
+		Finally
+			Me.Cursor = Cursors.Default
+		End Try
 	End Sub
 
 End Class
