@@ -78,6 +78,7 @@ Public Class MntoIT
         f.DescOperario = Me.ulDescOperario.Text
         f.IDOperarioIT = CInt(CurrentRow("IDOperarioIT"))
         f.ShowDialog()
+        f.Dispose()
         ' Requeried whatever the dialog returned, because parts may have changed there.
         Me.Requery.InvokeOnClick()
     End Sub
@@ -350,6 +351,7 @@ Public Class MntoIT
                 CldPartes.dsCalendar = New DataEngine().Filter("vMntoRHCalendarioPartes", New FilterItem("IDOperario", FilterOperator.Equal, CurrentRow("IDOperario"), FilterType.String))
                 Me.Requery.InvokeOnClick()
             End If
+            f.Dispose()
         End If
 
     End Sub
