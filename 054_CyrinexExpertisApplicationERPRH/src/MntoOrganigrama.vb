@@ -154,7 +154,7 @@ Public Class MntoOrganigrama
     End Sub
 
     Private Sub AbrirOficio()
-        ExpertisApp.OpenForm("RHOFICIO", Nothing, Nothing, Nothing)
+        ExpertisApp.OpenForm("RHOFICIO", New StringFilterItem("IDOficio", GridOficios.Value("IDOficio")))
     End Sub
 
     Private Sub AbrirOperario()
@@ -255,8 +255,13 @@ Public Class MntoOrganigrama
         Nodo.Tag = New TagOperario(dr("IDOperario"), dr("DescOperario") & String.Empty, _
                                    dr("IDOficio"), dr("DescOficio"))
         ' Color holds a Win32 COLORREF (0x00BBGGRR), so 255 paints the text red.
-        Nodo.ForeColor = Nz(System.Drawing.ColorTranslator.FromWin32(CInt(dr("Color"))), Color.Salmon)
+        Nodo.ForeColor = ColorNodo(dr("Color"))
         Return Nodo
+    End Function
+
+    Private Function ColorNodo(ByVal Valor As Object) As Color
+        If Valor Is Nothing OrElse IsDBNull(Valor) Then Return Color.Salmon
+        Return System.Drawing.ColorTranslator.FromWin32(CInt(Valor))
     End Function
 
     Private Sub ADDNodoOperario(ByVal IDOperario As String, ByVal DescOperario As String, ByVal oNode As TreeNode)
@@ -278,7 +283,7 @@ Public Class MntoOrganigrama
                 If IDOficio <> Row.Row("IDOficio") & String.Empty Then
                     ' Trade nodes always hang from the manager's node, never from the previous
                     ' trade node.
-                    NodoInterno = ADDNodoOficio(Row.Row("IDOficio"), Row.Row("DescOficio"), Nz(System.Drawing.ColorTranslator.FromWin32(CInt(Row.Row("Color"))), Color.Salmon), IDOperario, DescOperario, oNode)
+                    NodoInterno = ADDNodoOficio(Row.Row("IDOficio"), Row.Row("DescOficio"), ColorNodo(Row.Row("Color")), IDOperario, DescOperario, oNode)
                     IDOficio = Row.Row("IDOficio")
                 End If
 
@@ -287,7 +292,7 @@ Public Class MntoOrganigrama
                 Nodo.ImageIndex = NodoIndex.Operario
                 Nodo.SelectedImageIndex = NodoIndex.NodeSelected
                 Nodo.Tag = New TagOperario(Row.Row("IDOperario"), Row.Row("DescOperario"), _
-                                           Row.Row("IDOficio"), Row.Row("DescOficio"))
+                                           Row.Row("IDOficio") & String.Empty, Row.Row("DescOficio") & String.Empty)
                 'Al crear un nodo es preciso tambien ejecutarse a sí mismo, ya que un Nodo de Oficio ejecutará (e incluso ya ha ejecutado) la llamada recursiva.
                 ADDNodoOperario(Row.Row("IDOperario"), Row.Row("DescOperario"), Nodo)
 
@@ -368,6 +373,7 @@ Public Class MntoOrganigrama
             Else
                 Engine.UI.ExpertisApp.GenerateMessage("Modificación cancelada.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
+            frmCambios.Dispose()
 
         End If
 
@@ -472,7 +478,9 @@ Public Class MntoOrganigrama
                     dv.RowFilter = New StringFilterItem("IDOperario", [TO].IDOperario).Compose(New AdoFilterComposer)
                     ' Only a node is added and the row is left unchanged, so the next rebuild
                     ' drops it until someone depends on this worker.
-                    ADDNodoPadre(dv(0).Row)
+                    If dv.Count > 0 Then
+                        ADDNodoPadre(dv(0).Row)
+                    End If
                 End If
             Else
                 'Modificamos el Operario seleccionado en nuestro DataSet
@@ -484,6 +492,15 @@ Public Class MntoOrganigrama
                 ElseIf TypeOf (node.Tag) Is TagOficio Then
                     IDDependeDe = DirectCast(node.Tag, TagOficio).IDOperarioResponsable
                 End If
+
+                ' A worker cannot depend on himself or on anyone below him in the tree.
+                Dim NodoAux As TreeNode = node
+                Do While Not NodoAux Is Nothing
+                    If TypeOf (NodoAux.Tag) Is TagOperario AndAlso DirectCast(NodoAux.Tag, TagOperario).IDOperario = [TO].IDOperario Then
+                        Exit Sub
+                    End If
+                    NodoAux = NodoAux.Parent
+                Loop
 
                 ' Not a copy, so the new IDDependeDe lands in the data item's table.
                 Dim dv As New DataView(ndOperarios.Data)
