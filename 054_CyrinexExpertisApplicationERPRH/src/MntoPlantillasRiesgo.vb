@@ -94,7 +94,7 @@ Public Class MntoPlantillasRiesgo
     End Sub
 
     Private Sub AccionCopiarPlantilla()
-        Dim fCopia As New frmCopiaPlantilla
+        Using fCopia As New frmCopiaPlantilla
         If fCopia.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim data As Business.RH.ProcesosPlantillaRiesgos.dataCopiarPlantilla
             Me.Cursor = Cursors.WaitCursor
@@ -108,6 +108,7 @@ Public Class MntoPlantillasRiesgo
             Me.Requery.InvokeOnClick()
             Grid.Row = Posicion
         End If
+        End Using
     End Sub
 
 #End Region
