@@ -31,7 +31,7 @@ Partial Public Class MntoResponsable
         Me.Grid.EntityName = "RHResponsable"
         Me.Grid.Name = "Grid"
         Me.Grid.PrimaryDataFields = "IdResponsable"
-        Me.Grid.SecondaryDataFields = "IdResposable"
+        Me.Grid.SecondaryDataFields = "IdResponsable"
         Me.Grid.Size = New System.Drawing.Size(512, 257)
         Me.Grid.ViewName = "vMntoRHResponsable"
         '
