@@ -338,7 +338,7 @@ Public Class OrgEmpresa
             DtEstruc.Rows.Add(DrEstruc)
 
             NewID = ProcesarBucleEstructura(NewID, DtEstruc, DrEmpresa("IDEmpresa"))
-            NewID = ProcesarBucleSeccion(NewID, DtEstruc, DrEmpresa("IDEmpresa"))
+            NewID = ProcesarBucleSeccion(CInt(DrEstruc("ID")), DtEstruc, DrEmpresa("IDEmpresa"))
         Next
 
         Return NewID
@@ -350,7 +350,7 @@ Public Class OrgEmpresa
         Dim NewID As Integer
 
         DtSeccion = New RHSeccion().Filter(New FilterItem("IDEmpresa", FilterOperator.Equal, Empresa), Nothing, Nothing)
-        NewID = IDBucle
+        NewID = CInt(DtEstruc.Compute("Max(ID)", ""))
         For Each DrSeccion In DtSeccion.Select
             DrEstruc = DtEstruc.NewRow
             NewID = NewID + 1
@@ -401,6 +401,7 @@ Public Class OrgEmpresa
         For Each Elem As Line In Me.aLines
             e.Graphics.DrawLine(myPen, Elem.p1, Elem.p2)
         Next
+        myPen.Dispose()
         For Each Elem As PaintText In Me.aText
             e.Graphics.DrawString(Elem.Text, PaintPnl.Font, Brushes.Black, Elem.p)
         Next
