@@ -59,9 +59,8 @@ Public Class frmCambiosOrganigrama
         If Length(mIDOficio) > 0 Then
             ' Empleados del mismo oficio/empresa
             e.Filter.Add(New Expertis.Engine.StringFilterItem("IDOficio", mIDOficio))
-            ' Only operators whose IDOperario compares lower than mIDOperario, as strings, are
-            ' offered.
-            e.Filter.Add(New Expertis.Engine.StringFilterItem("IDOperario", Expertis.Engine.FilterOperator.LessThan, mIDOperario))
+            ' Every operator except mIDOperario himself is offered.
+            e.Filter.Add(New Expertis.Engine.StringFilterItem("IDOperario", Expertis.Engine.FilterOperator.NotEqual, mIDOperario))
         Else
             ' Without an IDOficio the search offers no rows at all.
             e.Filter.Add(New Expertis.Engine.NoRowsFilterItem())
