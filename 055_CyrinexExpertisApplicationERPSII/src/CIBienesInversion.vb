@@ -577,7 +577,7 @@ Public Class CIBienesInversion : Inherits CIMntoBase
                         ' This matches the cell value against SIIValorEnum and shows DescCodigo.
                         ' When the cell is null or no code matches, strDescripcionError stays
                         ' Nothing and the Length check skips the dialog.
-                        strDescripcionError = (From data As DataRow In dtDesplegable Where Not data.IsNull("IDCodigo") AndAlso data("SIIValorEnum") = Me.GridEstadosExpertis.GetValue(objColumna.Key) Select data("DescCodigo")).FirstOrDefault
+                        strDescripcionError = (From data As DataRow In dtDesplegable Where Not data.IsNull("SIIValorEnum") AndAlso data("SIIValorEnum") = Me.GridEstadosExpertis.GetValue(objColumna.Key) Select data("DescCodigo")).FirstOrDefault
                     End If
 
                     If Length(strDescripcionError) > 0 Then
