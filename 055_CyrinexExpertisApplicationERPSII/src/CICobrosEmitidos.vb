@@ -315,6 +315,8 @@ Public Class CICobrosEmitidos
         'Filtro de la factura
         'Factura Específica
         chkFacturaEspecifica.Checked = True
+        'Vencimiento Específico
+        chkVtoEspecifico.Checked = True
         'Estados
         'Situación
         cmbSituacion.Value = enumSIISituacion.Valido
@@ -467,6 +469,7 @@ Public Class CICobrosEmitidos
 
                 'Establemos el Cursor
                 Me.Cursor = Cursors.WaitCursor
+                Try
 
                 ''Obtenemos los avisos de cobro para generar el Suministro
                 arrVencimientos = (From row As DataRow In dt.AsEnumerable() Select CInt(row("IDCobro"))).Distinct.ToList
@@ -483,8 +486,10 @@ Public Class CICobrosEmitidos
                 'Re ejecutar el query
                 Me.Execute()
 
+                Finally
                 'Restablecemos el cursor
                 Me.Cursor = Cursors.Default
+                End Try
 
                 ' A Nothing result opens no log. Otherwise the log lists both errors and created
                 ' elements.
@@ -851,7 +856,7 @@ Public Class CICobrosEmitidos
                         ' The cell holds the SIIValorEnum, not the IDCodigo, and the first
                         ' matching row gives the text shown. No match or an empty description
                         ' shows nothing.
-                        strTexto = (From est As DataRow In dt Where Not est.IsNull("IDCodigo") AndAlso est("SIIValorEnum") = Me.GridEstadosExpertis.GetValue(cc.Key) Select est("DescCodigo")).FirstOrDefault
+                        strTexto = (From est As DataRow In dt Where Not est.IsNull("SIIValorEnum") AndAlso est("SIIValorEnum") = Me.GridEstadosExpertis.GetValue(cc.Key) Select est("DescCodigo")).FirstOrDefault
                     End If
 
                     'Transmitimos los datos recuperados de la Base de Datos con el texto explicativo
