@@ -252,7 +252,7 @@ Public Class CICobrosMetalico
         If Length(cmbEjercicio.Value) > 0 Then
             flt.Add("Ejercicio", FilterOperator.Equal, cmbEjercicio.Value, FilterType.Numeric)
         End If
-        If Length(cmbPeriodo.Value) > 0 Then
+        If blnFiltroEstados AndAlso Length(cmbPeriodo.Value) > 0 Then
             flt.Add("Periodo", FilterOperator.Equal, cmbPeriodo.Value, FilterType.String)
         End If
         If Length(txtRazonSocial.Text) > 0 Then
