@@ -72,8 +72,8 @@ Public Class ConsultaBienesInversion
     Public Function TratarRespuestaConsultaBInversion(ByVal data As DataTratarRespuestaConsultaBInversion, ByVal ListaCodigos As DataTable) As DataTratarRespuestaConsultaBInversionResult
 
         ' The exercise and period come from the reply header and are copied into every row.
-        Dim Ejercicio As String = data.Result.PeriodoLiquidacion.Ejercicio
-        Dim Periodo As String = data.Result.PeriodoLiquidacion.Periodo
+        Dim Ejercicio As String = If(data.Result Is Nothing, Nothing, data.Result.PeriodoLiquidacion.Ejercicio)
+        Dim Periodo As String = If(data.Result Is Nothing, Nothing, data.Result.PeriodoLiquidacion.Periodo)
         'CodigosSii
         If Not ListaCodigos Is Nothing AndAlso ListaCodigos.Rows.Count <> 0 Then
             Dim idListaCodigo_TipoFactura As String = ExpertisApp.ExecuteTask(Of Business.SII.enumSIIListaCodigos, String)(AddressOf Business.SII.SIIGeneral.GetIDLista, Business.SII.enumSIIListaCodigos.SiNoVerdadero)
@@ -136,7 +136,7 @@ Public Class ConsultaBienesInversion
 
                                 End If
                             End If
-                            drNew("ContraparteNombreRazon") = FacturaRecibida.IDFactura.IDEmisorFactura.NombreRazon
+                            If Not FacturaRecibida.IDFactura.IDEmisorFactura Is Nothing Then drNew("ContraparteNombreRazon") = FacturaRecibida.IDFactura.IDEmisorFactura.NombreRazon
                             drNew("NumSerieFacturaEmisor") = FacturaRecibida.IDFactura.NumSerieFacturaEmisor
                             ' The column is typed Date, so the formatted value must convert to a
                             ' date or the assignment throws.
