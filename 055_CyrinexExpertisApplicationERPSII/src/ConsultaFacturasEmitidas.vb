@@ -209,8 +209,8 @@ Public Class ConsultaFacturasEmitidas
     Public Function TratarRespuestaConsultaFEmitidas(ByVal data As DataTratarRespuestaConsultaFEmitidas, ByVal ListaCodigos As DataTable) As DataTratarRespuestaConsultaFEmitidasResult
         ' Ejercicio and Periodo come from the response header and are shared by every row
         ' built below.
-        Dim vejercicio As String = data.Result.PeriodoLiquidacion.Ejercicio
-        Dim vPeriodo As String = data.Result.PeriodoLiquidacion.Periodo
+        Dim vejercicio As String
+        Dim vPeriodo As String
 
         ' With no code list, nothing is processed and the function returns Nothing. The
         ' received file name is then also left unrecorded.
@@ -259,6 +259,8 @@ Public Class ConsultaFacturasEmitidas
             ' A response with no Result also makes the function return Nothing. The file name
             ' has already been stored by then.
             If Not data.Result Is Nothing Then
+                vejercicio = data.Result.PeriodoLiquidacion.Ejercicio
+                vPeriodo = data.Result.PeriodoLiquidacion.Periodo
 
                 Dim dtRespuesta As DataTable = GetDtRespuestaFacturas()
                 ' Any ResultadoConsulta other than Correcta still returns a table, but with no
@@ -705,9 +707,8 @@ Public Class ConsultaFacturasEmitidas
                 End If
             Else
 
-                ' When both are present, PrestacionServicios takes precedence. Entrega amounts
-                ' are summed only when PrestacionServicios or its Sujeta is missing, so the
-                ' two are never added together.
+                ' When both are present, PrestacionServicios and Entrega amounts are added
+                ' together.
                 If TypeOf data.FacturaEmitida.TipoDesglose.Item Is TipoConDesgloseType Then
                     Dim TipoConDesglose As TipoConDesgloseType = data.FacturaEmitida.TipoDesglose.Item
 
@@ -731,7 +732,8 @@ Public Class ConsultaFacturasEmitidas
 
                         End If
 
-                    Else
+                    End If
+
                         If Not TipoConDesglose.Entrega Is Nothing AndAlso Not TipoConDesglose.Entrega.Sujeta Is Nothing Then
 
                             If Not TipoConDesglose.Entrega.Sujeta.NoExenta Is Nothing AndAlso Not TipoConDesglose.Entrega.Sujeta.NoExenta.DesgloseIVA Is Nothing Then
@@ -754,7 +756,6 @@ Public Class ConsultaFacturasEmitidas
                             End If
 
                         End If
-                    End If
 
                 End If
 
