@@ -97,8 +97,12 @@ Public Class ConsultaFacturasRecibidas
     ''' from ListaCodigos. It also records the answer file name on the send record.
     ''' </summary>
     Public Function TratarRespuestaConsultaFRecibidas(ByVal data As DataTratarRespuestaConsultaFRecibidas, ByVal ListaCodigos As DataTable) As DataTratarRespuestaConsultaFRecibidasResult
-        Dim Ejercicio As String = data.Result.PeriodoLiquidacion.Ejercicio
-        Dim Periodo As String = data.Result.PeriodoLiquidacion.Periodo
+        Dim Ejercicio As String = Nothing
+        Dim Periodo As String = Nothing
+        If data.Result Is Nothing = False Then
+            Ejercicio = data.Result.PeriodoLiquidacion.Ejercicio
+            Periodo = data.Result.PeriodoLiquidacion.Periodo
+        End If
 
         ' When ListaCodigos is Nothing or empty, nothing is loaded, the answer file name is
         ' not recorded and the function returns Nothing.
