@@ -86,7 +86,9 @@ Public Class ConsultaPagosRecibidas
                 Dim IDLista$ = ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String)(AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.TipoDocumento) ' Lista Fra
                 ' The late-bound comparison follows Option Compare Text, so IDLista values
                 ' match regardless of case.
-                Dim dtListaFras As DataTable = (From rw In ListaCodigos Where Not rw.IsNull("IDLista") AndAlso rw("IDLista") = IDLista).CopyToDataTable
+                Dim lstFras As List(Of DataRow) = (From rw In ListaCodigos Where Not rw.IsNull("IDLista") AndAlso rw("IDLista") = IDLista).ToList
+                Dim dtListaFras As DataTable = Nothing
+                If lstFras.Count > 0 Then dtListaFras = lstFras.CopyToDataTable
 
 #Region "Actualizar Punteros"
                 Dim SII As New SIIControlEnvio
@@ -126,7 +128,7 @@ Public Class ConsultaPagosRecibidas
                                     rw("IDEmisorFactura") = DirectCast(data.Result, RespuestaConsultaFacturaPagosType).IDFactura.IDEmisorFactura.Item
                                 End If
                             End If
-                            If Length(reg.DatosPresentacion.CSV) > 0 Then
+                            If Not reg.DatosPresentacion Is Nothing AndAlso Length(reg.DatosPresentacion.CSV) > 0 Then
                                 rw("CSV") = reg.DatosPresentacion.CSV
                             End If
                             rw("NombreRazon") = DirectCast(data.Result, RespuestaConsultaFacturaPagosType).IDFactura.IDEmisorFactura.NombreRazon
