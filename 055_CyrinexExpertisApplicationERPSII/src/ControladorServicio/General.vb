@@ -30,7 +30,7 @@ Namespace ControladorServicio
                 If Not valorprop Is Nothing Then 'Si la propiedad tiene valor
                     Dim propiedadsalida As PropertyInfo = ObtenerPropiedad(salida, prop.Name) 'Obtener la propiedad del objeto salida
 
-                    If Not propiedadsalida Is Nothing Then
+                    If Not propiedadsalida Is Nothing AndAlso propiedadsalida.DeclaringType.IsInstanceOfType(salida) Then
                         'Cuando la propiedad de salida no corresponde a un array
                         If Not propiedadsalida.PropertyType.IsArray Then
                             If propiedadsalida.PropertyType.IsValueType Then
@@ -49,7 +49,7 @@ Namespace ControladorServicio
                                     objAtributos = propiedadsalida.GetCustomAttributes(False)
                                     For Each xpAtr In objAtributos
                                         If TypeOf xpAtr Is Xml.Serialization.XmlElementAttribute Then
-                                            If CType(xpAtr, Xml.Serialization.XmlElementAttribute).Type.Name = strNombreTipoObjeto Then
+                                            If CType(xpAtr, Xml.Serialization.XmlElementAttribute).Type IsNot Nothing AndAlso CType(xpAtr, Xml.Serialization.XmlElementAttribute).Type.Name = strNombreTipoObjeto Then
                                                 xmlSavePathAtr = CType(xpAtr, Xml.Serialization.XmlElementAttribute)
                                                 Exit For
                                             End If
@@ -90,8 +90,14 @@ Namespace ControladorServicio
                             objlocal = Array.CreateInstance(propiedadsalida.PropertyType.GetElementType(), CType(valorprop, Array).Length)
 
                             For i As Integer = 0 To CType(valorprop, Array).Length - 1
-                                Dim objinterno As Object = Convertir(CType(valorprop, Array).GetValue(i), propiedadsalida.PropertyType.GetElementType)
-                                objlocal.SetValue(objinterno, i)
+                                Dim elemento As Object = CType(valorprop, Array).GetValue(i)
+                                Dim tipoelemento As Type = propiedadsalida.PropertyType.GetElementType
+                                If elemento Is Nothing Then
+                                    objlocal.SetValue(elemento, i)
+                                Else
+                                    Dim objinterno As Object = Convertir(elemento, tipoelemento)
+                                    objlocal.SetValue(objinterno, i)
+                                End If
                             Next
 
                             propiedadsalida.SetValue(salida, objlocal, Nothing)
@@ -132,13 +138,15 @@ Namespace ControladorServicio
                     If Not pr.PropertyType.IsArray Then
                         If pr.PropertyType.IsClass Then
                             Dim objpr As Object = pr.GetValue(obj, Nothing)
-                            If objpr Is Nothing Then
+                            If objpr Is Nothing AndAlso pr.PropertyType IsNot GetType(String) AndAlso pr.PropertyType IsNot obj.GetType AndAlso pr.PropertyType.GetConstructor(Type.EmptyTypes) IsNot Nothing Then
                                 objpr = Activator.CreateInstance(pr.PropertyType)
                             End If
 
-                            propertyobj = ObtenerPropiedad(objpr, name)
-                            If Not propertyobj Is Nothing Then
-                                Exit For
+                            If objpr IsNot Nothing Then
+                                propertyobj = ObtenerPropiedad(objpr, name)
+                                If Not propertyobj Is Nothing Then
+                                    Exit For
+                                End If
                             End If
                         End If
                     End If
