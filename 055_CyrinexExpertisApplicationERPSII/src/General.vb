@@ -167,13 +167,16 @@ Public Module General
         End If
 
         Dim writer As System.Xml.XmlTextWriter = New System.Xml.XmlTextWriter(RutaFichero, System.Text.Encoding.UTF8)
-        Dim formatting As System.Xml.Formatting = System.Xml.Formatting.Indented
-        writer.Formatting = formatting
-        Dim oXmlSerializer As New XmlSerializer(data.ObjetoGrabar.GetType)
-        ' A single empty qualified name in the namespace list stops XmlSerializer from adding
-        ' the xsi and xsd declarations to the root element.
-        oXmlSerializer.Serialize(writer, data.ObjetoGrabar, New System.Xml.Serialization.XmlSerializerNamespaces(New System.Xml.XmlQualifiedName() {New System.Xml.XmlQualifiedName()}))
-        writer.Close()
+        Try
+            Dim formatting As System.Xml.Formatting = System.Xml.Formatting.Indented
+            writer.Formatting = formatting
+            Dim oXmlSerializer As New XmlSerializer(data.ObjetoGrabar.GetType)
+            ' A single empty qualified name in the namespace list stops XmlSerializer from adding
+            ' the xsi and xsd declarations to the root element.
+            oXmlSerializer.Serialize(writer, data.ObjetoGrabar, New System.Xml.Serialization.XmlSerializerNamespaces(New System.Xml.XmlQualifiedName() {New System.Xml.XmlQualifiedName()}))
+        Finally
+            writer.Close()
+        End Try
 
         ' The written path is returned as RutaFicheroProcesado; RutaFichero is always empty
         ' here.
