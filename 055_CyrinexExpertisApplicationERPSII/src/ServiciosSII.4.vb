@@ -150,6 +150,7 @@ Partial Public Class ServiciosSII
         Dim Continuar As Boolean = True
 
         For Each IDFactura As DataIDFacturas In IDFacturas
+            Continuar = True
 
             Dim Consulta As New Business.SII.DataConsultaSIIVencimientos(IDFactura.IDEmisorFactura, IDFactura.IDEmisorFacturaCodigoISO, IDFactura.IDEmisorFacturaIDTipo, IDFactura.NumSerieFacturaEmisor, IDFactura.FechaExpedicionFacturaEmisor, "")
             ' Each invoice gets its own prepared query. Its log is joined even when no query
