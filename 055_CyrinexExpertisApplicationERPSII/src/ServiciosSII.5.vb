@@ -145,7 +145,7 @@ Partial Public Class ServiciosSII
                 SIIControlEnvioDR("FicheroEnviado") = DataGrabarFicheroResult.RutaFicheroProcesado
                 SIIControlEnvioDT.Rows.Add(SIIControlEnvioDR)
                 Dim ConErrores As Boolean = False
-                Dim RespuestaMensaje As Object
+                Dim RespuestaMensaje As Object = Nothing
                 System.Net.ServicePointManager.ServerCertificateValidationCallback = New System.Net.Security.RemoteCertificateValidationCallback(AddressOf ServerCertificateValidationCallback)
                 Try
                     RespuestaMensaje = Controlador.SuministroLRBienesInversion(DataSuministroBienesInversionResult.UrlServicio, Certificado, consSuministro)
