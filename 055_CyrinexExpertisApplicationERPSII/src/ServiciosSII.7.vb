@@ -84,7 +84,7 @@ Partial Public Class ServiciosSII
                     ' ServicePointManager, so this callback applies to every HTTPS request in
                     ' the application domain, not only this call.
                     ServicePointManager.ServerCertificateValidationCallback = AddressOf ServerCertificateValidationCallback
-                    Dim resEnv As Object
+                    Dim resEnv As Object = Nothing
                     Try
                         resEnv = oServicio.SuministroLRDetOperacionIntracomunitaria(resultPrepararBloqueOIIntra.UrlServicio, oCertificate, titte)
 
@@ -260,7 +260,7 @@ Partial Public Class ServiciosSII
 
 
                     If Not resEnv Is Nothing Then
-                        Dim datos2GrabarFichero As New DataGrabarFichero(resEnv, enumSIIServicios.OpIntracomunitarias, tipoOp, True, resultGrabarFichero.RutaFicheroProcesado)
+                        Dim datos2GrabarFichero As New DataGrabarFichero(resEnv, enumSIIServicios.ConsultaOpIntra, tipoOp, True, resultGrabarFichero.RutaFicheroProcesado)
                         Dim resultalt As DataGrabarFicheroResult = GrabarFichero(datos2GrabarFichero)
 
                         ' resEnv is an Object, so these members are resolved late, at run
