@@ -47,7 +47,7 @@ Partial Public Class ServiciosSII
             cnLogFileFullName = GenerateLogFile()
         End If
         Try
-            Dim strFichero As String = Format(Today.Date.AddDays(-1), "yyyyMMdd") & "_" & cnEXEC_NAME & ".log"
+            Dim strFichero As String = IO.Path.Combine(IO.Path.GetDirectoryName(cnLogFileFullName), Format(Today.Date.AddDays(-1), "yyyyMMdd") & "_" & cnEXEC_NAME & ".log")
             If IO.File.Exists(strFichero) Then
                 IO.File.Delete(strFichero)
             End If
@@ -70,7 +70,7 @@ Partial Public Class ServiciosSII
             If ex.InnerException Is Nothing Then
                 Return ex.InnerException.Message
             Else
-                Return ex.InnerException.Message & Environment.NewLine & ex.InnerException.StackTrace & Environment.NewLine & GetExceptionMessage(ex.InnerException)
+                Return ex.Message & Environment.NewLine & ex.StackTrace & Environment.NewLine & GetExceptionMessage(ex.InnerException)
             End If
         End If
     End Function
@@ -219,8 +219,8 @@ Partial Public Class ServiciosSII
                         Dim FicheroRespuesta As General.DataGrabarFicheroResult = General.GrabarFichero(datFicheroRespuesta)
                         Dim RespuestaConsulta As Cyrinex.Expertis.Business.SII.FacturasEmitidas.RespuestaConsultaLRFacturasEmitidasType = Controlador.ConvertirRespuesta(Respuesta, GetType(Cyrinex.Expertis.Business.SII.FacturasEmitidas.RespuestaConsultaLRFacturasEmitidasType))
 
-                        If Respuesta.IndicadorPaginacion = Cyrinex.Expertis.Business.SII.FacturasEmitidas.IndicadorPaginacionType.S Then
-                            Dim UltimoRegistro As Cyrinex.Expertis.Business.SII.FacturasEmitidas.RegistroRespuestaConsultaEmitidasType = Respuesta.RegistroRespuestaConsultaLRFacturasEmitidas(Respuesta.RegistroRespuestaConsultaLRFacturasEmitidas.Length - 1)
+                        If RespuestaConsulta.IndicadorPaginacion = Cyrinex.Expertis.Business.SII.FacturasEmitidas.IndicadorPaginacionType.S Then
+                            Dim UltimoRegistro As Cyrinex.Expertis.Business.SII.FacturasEmitidas.RegistroRespuestaConsultaEmitidasType = RespuestaConsulta.RegistroRespuestaConsultaLRFacturasEmitidas(RespuestaConsulta.RegistroRespuestaConsultaLRFacturasEmitidas.Length - 1)
                             ClavePaginacion = New Cyrinex.Expertis.Business.SII.FacturasEmitidas.IDFacturaExpedidaBCType
                             ClavePaginacion.IDEmisorFactura = New Cyrinex.Expertis.Business.SII.FacturasEmitidas.IDFacturaExpedidaBCTypeIDEmisorFactura
                             ClavePaginacion.IDEmisorFactura.NIF = UltimoRegistro.IDFactura.IDEmisorFactura.NIF
