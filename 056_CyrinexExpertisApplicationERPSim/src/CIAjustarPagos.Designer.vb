@@ -132,12 +132,12 @@ Partial Class CIAjustarPagos
         '
         'FilterPanel
         '
-        Me.FilterPanel.Controls.Add(Me.lblFwiTotalPedido)
-        Me.FilterPanel.Controls.Add(Me.FwiTotalPedido)
-        Me.FilterPanel.Controls.Add(Me.lblFwiTotalFactura)
-        Me.FilterPanel.Controls.Add(Me.FwiTotalFactura)
-        Me.FilterPanel.Controls.Add(Me.lblFwiTotalAlbaran)
-        Me.FilterPanel.Controls.Add(Me.FwiTotalAlbaran)
+        Me.PicTotales.Controls.Add(Me.lblFwiTotalPedido)
+        Me.PicTotales.Controls.Add(Me.FwiTotalPedido)
+        Me.PicTotales.Controls.Add(Me.lblFwiTotalFactura)
+        Me.PicTotales.Controls.Add(Me.FwiTotalFactura)
+        Me.PicTotales.Controls.Add(Me.lblFwiTotalAlbaran)
+        Me.PicTotales.Controls.Add(Me.FwiTotalAlbaran)
         Me.FilterPanel.Controls.Add(Me.lblFwiIDTipoPago)
         Me.FilterPanel.Controls.Add(Me.lblcFwiIDTipoPago)
         Me.FilterPanel.Controls.Add(Me.FwiIDTipoPago)
