@@ -458,9 +458,11 @@ Public Class CISimulacionTesoreria
         ' Choosing a tipo de cobro limits the sales side to Cobro and CobrosPeriodicos rows with
         ' that IDTipoCobroPago. Tipo de pago does the same for Pago and PagosPeriodicos. When both
         ' are set, either side may match.
-        objFilter = ConstruirFiltroTipoPagoCobro(objFilter, objfiltroChecksVentas, objFiltroCompras)
+        Dim objFiltroTipoVentas As New Filter
+        Dim objFiltroTipoCompras As New Filter
+        objFilter = ConstruirFiltroTipoPagoCobro(objFilter, objFiltroTipoVentas, objFiltroTipoCompras)
 
-        objFilter = ConstruirFiltroSituacionPagoCobro(objFilter, objfiltroChecksVentas, objFiltroCompras)
+        objFilter = ConstruirFiltroSituacionPagoCobro(objFilter, objFiltroTipoVentas, objFiltroTipoCompras)
 
         If Not IsNothing(Me.mdtSimulacion) Then
             ' The running balance covers only the rows that pass the current filter, taken in
@@ -730,7 +732,7 @@ Public Class CISimulacionTesoreria
     Sub jngSimulacion_RecordUpdated(ByVal sender As Object, ByVal e As System.EventArgs) Handles jngSimulacion.RecordUpdated
         Dim drSimul As DataRow
         For Each drSimul In mdtSimulacion.Select(Nothing, Nothing, DataViewRowState.CurrentRows)
-            If drSimul.RowState = DataRowState.Modified AndAlso Not drSimul("Modificado") Then
+            If drSimul.RowState = DataRowState.Modified AndAlso (drSimul.IsNull("Modificado") OrElse Not drSimul("Modificado")) Then
                 drSimul("Modificado") = True
             End If
         Next
@@ -799,6 +801,7 @@ Public Class CISimulacionTesoreria
                     drowSimulacion.Item("DescSituacion") = "Pendiente Servir"
             End Select
         Next
+        Me.mdtSimulacion.AcceptChanges()
         Me.jngSimulacion.DataSource = dvSimulacion
     End Sub
 
