@@ -434,7 +434,7 @@ Public Class CIGestionDeSolicitud
                     If Length(e.Value & String.Empty) > 0 Then
                         dtProveedor = oProveedor.SelOnPrimaryKey(e.Value)
                         If dtProveedor.Rows.Count = 0 Then
-                            ExpertisApp.GenerateMessage("El Proveedor | no existe.", MessageBoxButtons.OK, MessageBoxIcon.Information, ExpertisApp.Title, .GetValue(e.Column.Key))
+                            ExpertisApp.GenerateMessage("El Proveedor | no existe.", MessageBoxButtons.OK, MessageBoxIcon.Information, e.Value & String.Empty)
                             e.Cancel = True
                         Else
                             .SetValue("IDProveedor", e.Value)
