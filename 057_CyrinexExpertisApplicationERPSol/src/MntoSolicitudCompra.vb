@@ -253,8 +253,8 @@ Public Class MntoSolicitudCompra
             .Columns("IDAlmacen").DefaultValue = GetAlmacenCentro()
         End With
 
-        ' Runs only in View state and when the current row has an IDContador value.
-        If Me.RecordsState = Engine.UI.RecordsState.View AndAlso Length(Me.CurrentRow("IDContador")) > 0 Then
+        ' Runs only for a new, unsaved header with an IDContador value.
+        If Me.RecordsState = Engine.UI.RecordsState.[New] AndAlso Length(Me.CurrentRow("IDContador")) > 0 Then
             UpdateData(True)
         End If
     End Sub
