@@ -232,7 +232,7 @@ Public Class EnvioASubContratacion
             Dim datosCheck As DataTable = chkRecords.Copy()
             datosCheck.Columns.Add("FechaEntrega", GetType(Date))
             'Mostramos el formulario de selección de agrupación (por proveedor o todo junto)
-            Dim frm As New frmLanzarPedido
+            Using frm As New frmLanzarPedido
             frm.jngPrevio.DataSource = datosCheck
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.Cursor = Cursors.WaitCursor
@@ -264,6 +264,7 @@ Public Class EnvioASubContratacion
                 Me.UnCheckAllRecords()
                 Me.RetrieveData(Cyrinex.Expertis.Engine.DataProviderActions.GetData, Nothing, Nothing)
             End If
+            End Using
 
         End If
     End Sub
