@@ -101,9 +101,9 @@ Public Class Seguimiento
                                     ' The tracker restarts empty for each order, so delivery-note
                                     ' repeats are only checked within it.
                                     Dim str As String = System.DBNull.Value.ToString
-                                    ' Delivery-note rows are selected by order ID alone, so they
-                                    ' are not limited to the current operation.
-                                    Dim Alb() As DataRow = DtCop2.Select("IDPedido=" & strPED)
+                                    ' Delivery-note rows are selected by order ID within the
+                                    ' current operation.
+                                    Dim Alb() As DataRow = DtCop2.Select("IDOperacion='" & DrOpe("IDOperacion") & "' AND IDPedido=" & strPED)
                                     For Each DrAlbaran As DataRow In Alb
                                         If Engine.Length(DrAlbaran("IDAlbaran")) > 0 Then
                                             If str <> CStr(DrAlbaran("IDAlbaran")) Then
@@ -148,7 +148,7 @@ Public Class Seguimiento
                                                             ' Format "#,0.0###" keeps one to four decimals with
                                                             ' grouping: 1234.5 gives "1,234.5", 2 gives "2.0",
                                                             ' and 3.123456 gives "3.1235".
-                                                            nod.Text = QPedida & Format(obj(0)("QServidaAlbaran"), "#,0.0###")
+                                                            nod.Text = QServida & Format(obj(0)("QServidaAlbaran"), "#,0.0###")
                                                             TvSeg.Nodes(NewNod.Index).Nodes(NewNodHijo.Index).Nodes(NodHijoHijo.Index).Nodes.Add(nod)
                                                         End If
                                                     End If
@@ -162,7 +162,7 @@ Public Class Seguimiento
                                                 NodHijoHijo3.Tag = "IDLineaAlbaran=" & objAl(0)("IDLineaAlbaran")
                                                 NodHijoHijo3.ImageIndex = 1
                                                 NodHijoHijo3.SelectedImageIndex = 1
-                                                NodHijoHijo3.Text = QPedida & Format(objAl(0)("QServidaAlbaran"), "#,0.0###")
+                                                NodHijoHijo3.Text = QServida & Format(objAl(0)("QServidaAlbaran"), "#,0.0###")
                                                 TvSeg.Nodes(NewNod.Index).Nodes(NewNodHijo.Index).Nodes.Add(NodHijoHijo3)
                                             End If
                                         End If
@@ -280,8 +280,10 @@ Public Class Seguimiento
 #Region " ROCgen - Eventos de referencia - EventsMapping "
 
     Private Sub Seguimiento_Navigated(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.NavigatedEventArgs) Handles MyBase.Navigated
-        If Not Me.CurrentData.Rows(0) Is Nothing Then
+        If Me.CurrentData Is Nothing OrElse Me.CurrentData.Rows.Count > 0 Then
             CargarDatos()
+        Else
+            TvSeg.Nodes.Clear()
         End If
     End Sub
 
