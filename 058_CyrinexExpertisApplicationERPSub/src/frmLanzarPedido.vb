@@ -85,7 +85,7 @@ Public Class frmLanzarPedido
             ' With supplier grouping and no counter chosen, each line sharing the first line's
             ' supplier must have a management centre whose purchase-order counter matches the
             ' first line's centre's counter.
-            If Me.optAgruparPorProveedor.Checked And Len(Me.cboContador.Text) = 0 Then
+            If Not Error1 And Me.optAgruparPorProveedor.Checked And Len(Me.cboContador.Text) = 0 Then
 
                 drSel = dt.Select()
                 For i = 0 To drSel.Length - 1
@@ -95,6 +95,7 @@ Public Class frmLanzarPedido
                         If Nz(dtIDContador.Rows(0).Item("IDContadorPedidoCompra"), "") <> Nz(dtCntgest.Rows(0).Item("IDContadorPedidoCompra"), "") Then
                             Error1 = True
                             ExpertisApp.GenerateMessage("El contador es obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            Exit For
                         End If
                     End If
                 Next
