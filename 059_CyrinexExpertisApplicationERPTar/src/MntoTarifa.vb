@@ -577,7 +577,9 @@ Public Class MntoTarifa
                 ' The edited value is rounded to the currency's price decimals. For example,
                 ' 12.3456 with 2 decimals becomes 12.35. Discounts use the same precision as the
                 ' price.
-                jngTArticulo.SetValue(e.Column.Key, xRound(CDbl(jngTArticulo.GetValue(e.Column.Key)), IntDecPrec))
+                If Length(jngTArticulo.GetValue(e.Column.Key)) > 0 Then
+                    jngTArticulo.SetValue(e.Column.Key, xRound(CDbl(jngTArticulo.GetValue(e.Column.Key)), IntDecPrec))
+                End If
         End Select
     End Sub
 
