@@ -65,8 +65,8 @@ Public Class CITesoreriaPorBanco
     End Function
 
     ''' <summary>
-    ''' This runs only on load, so later changes to the checkbox do not change grid column
-    ''' visibility.
+    ''' This runs on load and after each query, so grid column visibility follows the checkbox
+    ''' state used for the last query.
     ''' </summary>
     Private Sub ConfigurarGrid()
         With Grid
@@ -167,6 +167,7 @@ Public Class CITesoreriaPorBanco
 
             'Cargamos el dt resultante
             Grid.DataSource = dtResultado
+            ConfigurarGrid()
 
         Catch ex As Exception
             ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -419,6 +420,7 @@ Public Class CITesoreriaPorBanco
             ' Only an OK result from the detail dialog re-runs the query.
             If dlgRes = DialogResult.OK Then
                 Me.ConsultaInteractiva()
+                Me.CalcularTotales()
             End If
 
         Catch ex As Exception
