@@ -114,8 +114,9 @@ Public Class frmDetalle
             AbrirDetalle = Me.mDialogResult
 
         Catch ex As Exception
-            ' Any failure while setting up or showing the dialog is reported to the caller only as
-            ' Cancel.
+            ' Any failure while setting up or showing the dialog is shown to the user and reported
+            ' to the caller as Cancel.
+            ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error, New Object() {})
             AbrirDetalle = DialogResult.Cancel
         End Try
 
@@ -131,7 +132,7 @@ Public Class frmDetalle
         Dim mf0 As Filter = New Filter
 
         If strIdBancoPropio <> String.Empty Then
-            mf0.Add(New StringFilterItem("IDBancoPropio", FilterOperator.Equal, Me.mstrIdBancoPropio))
+            mf0.Add(New StringFilterItem("IDBancoPropio", FilterOperator.Equal, strIdBancoPropio))
         End If
 
         Select Case enTipoDetalle
@@ -140,19 +141,19 @@ Public Class frmDetalle
                 enumTipoDetalle.edNumvtosPendientesAyerPantallaCajas
                 ' Pending-yesterday types take everything due strictly before FechaDesde;
                 ' FechaHasta is ignored.
-                mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.LessThan, Me.mdtmFechaDesde))
+                mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.LessThan, dtmFechaDesde))
 
             Case enumTipoDetalle.edNumvtosVencidosHoyPantallaCacheFinanciero, _
                 enumTipoDetalle.edNumvtosVencidosHoyPantallaCajas
-                mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.GreaterThanOrEqual, Me.mdtmFechaDesde))
+                mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.GreaterThanOrEqual, dtmFechaDesde))
                 ' Nothing for a DateTime is DateTime.MinValue, so passing the default date leaves
                 ' the range open at the top.
-                If dtmFechaHasta <> Nothing Then mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.LessThanOrEqual, Me.mdtmFechaHasta))
+                If dtmFechaHasta <> Nothing Then mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.LessThanOrEqual, dtmFechaHasta))
 
             Case enumTipoDetalle.edResultadoListadoRemesa
                 mf0.Add(New IsNullFilterItem("IdRemesa", False))
-                mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.GreaterThanOrEqual, Me.mdtmFechaDesde))
-                If dtmFechaHasta <> Nothing Then mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.LessThanOrEqual, Me.mdtmFechaHasta))
+                mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.GreaterThanOrEqual, dtmFechaDesde))
+                If dtmFechaHasta <> Nothing Then mf0.Add(New DateFilterItem("FechaVencimiento", FilterOperator.LessThanOrEqual, dtmFechaHasta))
         End Select
         ConstruirFilter = mf0
     End Function
