@@ -109,7 +109,8 @@ Public Class FrmMntoTareasPredefinidas
     If e.Column.Key = "TodoTipo" Then
       If Not Me.GridCabecera.GetValue("TodoTipo") Then
         'True
-        If Not Me.MDtTiposObras Is Nothing AndAlso Me.MDtTiposObras.Rows.Count > 0 Then
+        If Not Me.MDtTiposObras Is Nothing AndAlso Me.MDtTiposObras.Rows.Count > 0 _
+          AndAlso Object.Equals(Me.MIDTareaTiposObras, Me.GridCabecera.GetValue("IDTareaPredefinida")) Then
           Me.GridTiposObras.DataSource = Me.MDtTiposObras
           ' The stash is cleared once restored, so a later save cannot delete the restored links.
           Me.MDtTiposObras = Nothing
@@ -124,6 +125,7 @@ Public Class FrmMntoTareasPredefinidas
       Else
         'False
         Me.MDtTiposObras = CType(Me.GridTiposObras.DataSource, DataTable)
+        Me.MIDTareaTiposObras = Me.GridCabecera.GetValue("IDTareaPredefinida")
         Me.GridTiposObras.DataSource = Nothing
         Me.GridTiposObras.AllowAddNew = InheritableBoolean.False
         Me.GridTiposObras.AllowEdit = InheritableBoolean.False
@@ -133,7 +135,7 @@ Public Class FrmMntoTareasPredefinidas
   End Sub
 
   Private Sub GridTiposObras_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles GridTiposObras.GotFocus
-    CargarTiposObras()
+    If Me.GridTiposObras.DataSource Is Nothing Then CargarTiposObras()
   End Sub
 
   ''' <summary>
@@ -153,7 +155,8 @@ Public Class FrmMntoTareasPredefinidas
       If Not DtTareaTipoObra Is Nothing AndAlso DtTareaTipoObra.Rows.Count > 0 Then
         BT2 = New TareaTipoObra
         BT2.Update(DtTareaTipoObra)
-      ElseIf Not Me.MDtTiposObras Is Nothing AndAlso Me.MDtTiposObras.Rows.Count > 0 Then
+      End If
+      If Not Me.MDtTiposObras Is Nothing AndAlso Me.MDtTiposObras.Rows.Count > 0 Then
         Dim BT3 As New TareaTipoObra
         BT3.Delete(MDtTiposObras)
       End If
@@ -166,6 +169,7 @@ Public Class FrmMntoTareasPredefinidas
   ''' at a time.
   ''' </summary>
   Private MDtTiposObras As DataTable
+  Private MIDTareaTiposObras As Object
 
 #End Region
 
