@@ -108,6 +108,7 @@ Public Class MntoTipoIva
         f.IDTipoIVA = CStr(Grid.GetValue("IDTipoIVA"))
         f.DescTipoIVA = CStr(Grid.GetValue("DescTipoIVA"))
         f.ShowDialog()
+        f.Dispose()
         ' Reload so that changes made in the history dialog show in the grid.
         Requery.InvokeOnClick()
     End Sub
@@ -173,6 +174,7 @@ Public Class MntoTipoIva
 
                             ' Modal, so the cell update waits until the dialog closes.
                             oFrmHistorico.ShowDialog()
+                            oFrmHistorico.Dispose()
                     End Select
                 End If
         End Select
