@@ -22,12 +22,12 @@ Public Class MntoTipoLinea
 #Region "Comportamiento del Mantenimiento"
     Private Sub Grid_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles Grid.EditingCell
         Try
-            ' Row -1 is the new-record row. The Or also blocks the key there once it holds a
-            ' value.
+            ' Row -1 is the new-record row. The key stays editable there until the record is
+            ' saved.
             Select Case e.Column.Key
                 Case "IDTipoLinea"
                     'No se permite la edición de la clave en los registros existentes
-                    e.Cancel = Not (Grid.Row = -1) Or Length(e.Value) > 0
+                    e.Cancel = Not (Grid.Row = -1)
             End Select
         Catch ex As Exception
             ' Errors are shown to the user rather than raised.
