@@ -433,7 +433,7 @@ Public Class OPT
             _Fecha = Fecha
             _Fecha2 = Fecha
 
-            If oMyItem.Estado = enumofEstado.enumofTerminado Then Return
+            If oMyItem.Estado = enumofEstado.enumofTerminado Then Continue For
 
             ' Doble tries to fit forward from Fecha into the gap before the next booking. If the
             ' item does not fit, it searches backward from Fecha, jumping over each earlier
