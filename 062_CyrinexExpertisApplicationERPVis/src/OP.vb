@@ -60,26 +60,26 @@ Public Class OP
                 Try
                     Return CInt(dblTime)
                 Catch ex As Exception
-                    If TypeOf ex Is ArgumentOutOfRangeException Then Return Integer.MaxValue
+                    If TypeOf ex Is OverflowException Then Return Integer.MaxValue
                 End Try
             Case BusinessEnum.enumorTiempo.Minutos
                 Try
                     Return CInt(dblTime * 60)
                 Catch ex As Exception
-                    If TypeOf ex Is ArgumentOutOfRangeException Then Return Integer.MaxValue
+                    If TypeOf ex Is OverflowException Then Return Integer.MaxValue
                 End Try
             Case BusinessEnum.enumorTiempo.Horas
                 Try
                     Return CInt(dblTime * 3600)
                 Catch ex As Exception
-                    If TypeOf ex Is ArgumentOutOfRangeException Then Return Integer.MaxValue
+                    If TypeOf ex Is OverflowException Then Return Integer.MaxValue
                 End Try
             Case BusinessEnum.enumorTiempo.Dias
                 Try
                     ' A day is taken as 86400 seconds, so 0.5 days gives 43200.
                     Return CInt(dblTime * cintSegundosDia)
                 Catch ex As Exception
-                    If TypeOf ex Is ArgumentOutOfRangeException Then Return Integer.MaxValue
+                    If TypeOf ex Is OverflowException Then Return Integer.MaxValue
                 End Try
         End Select
     End Function
