@@ -38,7 +38,8 @@ Public Class PedidoOpItem
                 "Art : " & mRw(OPItem.colIDArticulo) & vbNewLine & _
                 "Q. Fabricar : " & mRw(OPItem.colQFabricar) & vbNewLine & _
                 "Inicio : " & Me.StartDate & vbNewLine & _
-                "Fin : " & Me.EndDate & vbNewLine
+                "Fin : " & Me.EndDate & vbNewLine & _
+                strTipToShow
         End Get
     End Property
 
