@@ -56,7 +56,7 @@ Public Class frmAnalyze
             End If
         Next
 
-        lblPorcentage.Text &= " " & Format(100 * (nOF / arrOfs.Length), "f") & " %"
+        lblPorcentage.Text &= " " & Format(If(arrOfs.Length > 0, 100 * (nOF / arrOfs.Length), 0.0), "f") & " %"
         lblDias.Text &= " " & If(nOF > 0, SumDays / nOF, 0).ToString("#0") & " días"
 
         grdOFs.DataSource = dtOfs
