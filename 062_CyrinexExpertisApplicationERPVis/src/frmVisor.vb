@@ -1100,6 +1100,7 @@ Public Class frmVisor
                 oOp = oOp.NextOp
             Loop
         Next
+        htMovedItems.Clear()
 
         For Each oCentro In CFControl1.Rows
             oCentro.mrwCtr("ProgVisible") = oCentro.Visible
@@ -1236,8 +1237,9 @@ Public Class frmVisor
         Dim strOF As String = InputBox("Introduzca un Nº de OF")
         Dim oOp As OPItem
         If Not Len(strOF) = 0 Then
-            For Each oOp In objRown.GetItems
-                If strOF.Equals(oOp.mRw(OPItem.colNOrden)) Then
+            For Each oItem As Item In objRown.GetItems
+                oOp = TryCast(oItem, OPItem)
+                If Not oOp Is Nothing AndAlso strOF.Equals(oOp.mRw(OPItem.colNOrden)) Then
                     CFControl1.SelectedDate = oOp.StartDate
                     Return
                 End If
@@ -1370,7 +1372,9 @@ Public Class frmVisor
         For i As Integer = 0 To CFControl1.Rows.Length - 1
             Dim oItems As Item() = CFControl1.Rows(i).GetItems
             For Each oItem As Item In oItems
-                CFControl1.Rows(i).Delete(oItem)
+                If Not TypeOf oItem Is PedidoOpItem Then
+                    CFControl1.Rows(i).Delete(oItem)
+                End If
             Next
         Next
 
