@@ -115,7 +115,9 @@ Public Class Month
             MyBase.OnPaint(e)
             With e.Graphics
                 ' Width - 1 and Height - 1 keep the right and bottom edges inside the client area.
-                .DrawRectangle(New Pen(m_bordercolor), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+                Using penBorder As New Pen(m_bordercolor)
+                    .DrawRectangle(penBorder, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+                End Using
             End With
         End Sub
 
@@ -395,7 +397,7 @@ Public Class Month
     ''' Zero-based month number, 0 to 11.
     ''' </summary>
     Private m_MonthNum As Short = System.DateTime.Today.Month - 1
-    <System.ComponentModel.Category("Expertis"), System.ComponentModel.DefaultValue(GetType(Short), "1")> Public Property MonthNum() As Short
+    <System.ComponentModel.Category("Expertis")> Public Property MonthNum() As Short
         Get
             Return m_MonthNum
         End Get
