@@ -67,6 +67,8 @@ Public Class MonthClass
         ' Throws ArgumentOutOfRangeException when the month is outside 1 to 12 or the year outside
         ' 1 to 9999.
         Dim InitDate As New Date(intMonthYear, intMonth, 1)
+        mMonth = intMonth
+        mMonthYear = intMonthYear
         ' The last day comes from the 1st plus one month minus one day, so a 30-day month gives
         ' 30.
         Dim EndDate As New Date(intMonthYear, intMonth, InitDate.AddMonths(1).AddDays(-1).Day)
