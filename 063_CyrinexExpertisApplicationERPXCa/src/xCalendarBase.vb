@@ -339,6 +339,7 @@ Public Class xCalendarBase
             ' count already matches, the items are taken as built and left alone.
             If mnuAttributes.Commands.Count <> m_Attributes.Count + 1 Then
 
+                Me.mnuAttributes.Commands.Clear()
                 Dim intIndex As Int16 = 0
                 Dim objDays As AttributeClass
 
@@ -1513,9 +1514,9 @@ Public Class xCalendarBase
         End If
         dFecha1 = New DateTime(intYear, intMes + 1, 1)
         ' Example: October 2024 with 4 months gives dFecha1 = 2024-10-01 and LastMonth = 1.
-        ' Since 10 >= 1, dFecha2 is 2025-01-31. The end date moves into the next year whenever
-        ' the 1-based start month is not below LastMonth.
-        If intMes + 1 >= LastMonth Then
+        ' Since 10 > 1, dFecha2 is 2025-01-31. The end date moves into the next year whenever
+        ' the 1-based start month is above LastMonth.
+        If intMes + 1 > LastMonth Then
             ' Avanza un año
             If LastMonth = 12 Then
                 dFecha2 = New DateTime(intYear + 1, LastMonth, New DateTime(intYear + 2, 1, 1).AddDays(-1).Day)
