@@ -669,6 +669,7 @@ Public Class BdgArticuloModelo
         For Each IDArticulo In data.Articulos
             ' Comprobamos que el artículo no esté ya asignado al modelo 
             Dim ArticuloAsignado As List(Of DataRow) = (From entity In oArticuloModeloBBDD Where entity("IDArticulo") = IDArticulo Select entity).ToList
+            ArticuloAsignado.AddRange(From entity In oArticuloModeloAAsignar Where entity("IDArticulo") = IDArticulo Select entity)
 
             If Not ArticuloAsignado Is Nothing AndAlso ArticuloAsignado.Count > 0 Then
                 Dim ErrorArticulo As New ClassErrors(IDArticulo, ParseFormatString(AdminData.GetMessageText("El Artículo {0} ya está asociado al Modelo {1}."), Quoted(IDArticulo), Quoted(data.IDModelo)))
