@@ -29,7 +29,7 @@ Public Class BdgDeclaracionLineaRegMvtoProducto
    ''' </summary>
    <Task()> Public Shared Sub ValidarDatosObligatorios(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        If data("IDDeclaracion").Equals(System.Guid.Empty) Then
+        If IsDBNull(data("IDDeclaracion")) OrElse data("IDDeclaracion").Equals(System.Guid.Empty) Then
             ApplicationService.GenerateError("El ID. Declaración es obligatorio.")
         End If
 
