@@ -13,7 +13,7 @@ Imports Cyrinex.Expertis.Engine.DAL
 Public Class BdgDeclaracionLineaRegProcesoPractica
     Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
 
-    Private Const cnEntidad As String = "tbtbBdgDeclaracionLineaRegProcesoPractica"
+    Private Const cnEntidad As String = "tbBdgDeclaracionLineaRegProcesoPractica"
 
     Public Sub New()
         MyBase.New(cnEntidad)
@@ -29,7 +29,7 @@ Public Class BdgDeclaracionLineaRegProcesoPractica
    ''' </summary>
    <Task()> Public Shared Sub ValidarDatosObligatorios(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        If data("IDDeclaracion").Equals(System.Guid.Empty) Then
+        If IsDBNull(data("IDDeclaracion")) OrElse data("IDDeclaracion").Equals(System.Guid.Empty) Then
             ApplicationService.GenerateError("El IDDeclaracion es obligatorio.")
         End If
 
