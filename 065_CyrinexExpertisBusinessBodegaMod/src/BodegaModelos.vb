@@ -35,7 +35,7 @@ Public Class BdgDeclaracionLinea55X
     End Sub
 
     Protected Overrides Sub RegisterValidateTasks(ByVal validateProcess As BusinessProcesses.Process)
-        MyBase.RegisterAddnewTasks(validateProcess)
+        MyBase.RegisterValidateTasks(validateProcess)
 
         validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatosObligatorios)
     End Sub
@@ -116,7 +116,7 @@ Public Class BdgDeclaracionLineaRegEmbotellado
     End Sub
 
     Protected Overrides Sub RegisterValidateTasks(ByVal validateProcess As BusinessProcesses.Process)
-        MyBase.RegisterAddnewTasks(validateProcess)
+        MyBase.RegisterValidateTasks(validateProcess)
 
         validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatosObligatorios)
     End Sub
@@ -255,7 +255,7 @@ Public Class BdgDeclaracionLineaRegEntradasSalidasVino
     End Sub
 
     Protected Overrides Sub RegisterValidateTasks(ByVal validateProcess As BusinessProcesses.Process)
-        MyBase.RegisterAddnewTasks(validateProcess)
+        MyBase.RegisterValidateTasks(validateProcess)
 
         validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatosObligatorios)
     End Sub
