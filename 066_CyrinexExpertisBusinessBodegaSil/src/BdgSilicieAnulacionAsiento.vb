@@ -253,7 +253,7 @@ Public Class BdgSilicieAnulacionAsiento
                             ' sent. If none matches, no ledger row is created, but the control
                             ' line below is still written.
                             Dim dtAsientoPrevio As DataRow = (From c In dtAsientos
-                                                              Where c("NumAsiento") = numAsientoPrevio _
+                                                              Where Not c.IsNull("NumAsiento") AndAlso c("NumAsiento") = numAsientoPrevio _
                                                               Select c).FirstOrDefault
 
                             If Not dtAsientoPrevio Is Nothing Then
@@ -297,11 +297,11 @@ Public Class BdgSilicieAnulacionAsiento
                                     Dim filtroAsientoBaja As New Filter
                                     filtroAsientoBaja.Add(New GuidFilterItem("IDAsientoAgregado", dtAsientoPrevio("IDAsiento")))
 
-                                    dtAsientosBaja = objAsientos.Filter(filtroAsientoBaja)
+                                    Dim dtBajaActual As DataTable = objAsientos.Filter(filtroAsientoBaja)
 
                                     ' Marcarlo para borrado, si tiene elementos relacionados ha de ser sustituido
-                                    If dtAsientosBaja.Rows.Count > 0 Then
-                                        For Each rowAsientosBaja As DataRow In dtAsientosBaja.Rows
+                                    If dtBajaActual.Rows.Count > 0 Then
+                                        For Each rowAsientosBaja As DataRow In dtBajaActual.Rows
                                             If data.blnModificacion Then
                                                 ' Entries aggregated into the cancelled one move to
                                                 ' the replacement on a modification. On a plain
@@ -313,6 +313,12 @@ Public Class BdgSilicieAnulacionAsiento
 
                                         Next
 
+                                    End If
+
+                                    If dtAsientosBaja Is Nothing Then
+                                        dtAsientosBaja = dtBajaActual
+                                    Else
+                                        dtAsientosBaja.Merge(dtBajaActual)
                                     End If
 
                                 End If
