@@ -110,6 +110,7 @@ Public Class BdgSilicieConsultaExistencias
 
             If Length(data.Epigrafe) <> 0 Then datosProducto.EpigrafeFiscal = data.Epigrafe
             If Length(data.CodigoEpigrafe) <> 0 Then datosProducto.CodigoEpigrafe = data.CodigoEpigrafe
+            If Length(data.Clave) <> 0 Then datosProducto.Clave = data.Clave
             If Length(data.CodigoNC) <> 0 Then datosProducto.CodigoNC = data.CodigoNC
             If Length(data.RefProducto) <> 0 Then datosProducto.RefProducto = data.RefProducto
 
