@@ -264,13 +264,13 @@ Public Class BdgSilicieConsultaImpuestosAlmacenes
                                     ' Specified flag.
                                     If Not (oAsiento.DatosProducto.DatosAlcohol.DatosEnvase.NumeroEnvases Is Nothing) Then oRow("NumeroEnvases") = oAsiento.DatosProducto.DatosAlcohol.DatosEnvase.NumeroEnvases
                                 End If
-                                If Not oAsiento.DatosProducto.DatosTabaco Is Nothing Then
-                                    'Grado Plato Medio  ( CUIDADO: de momento solo daremos total grado Plato )
-                                    If oAsiento.DatosProducto.DatosTabaco.ValorGlobalTabacoSpecified Then oRow("ValorGlobalTabaco") = oAsiento.DatosProducto.DatosTabaco.ValorGlobalTabaco
-                                    If oAsiento.DatosProducto.DatosTabaco.PrecioVentaPublicoSpecified Then oRow("PrecioVentaPublico") = oAsiento.DatosProducto.DatosTabaco.PrecioVentaPublico
-                                    If oAsiento.DatosProducto.DatosTabaco.ContenidoUnidadVentaSpecified Then oRow("ContenidoUnidadVenta") = oAsiento.DatosProducto.DatosTabaco.ContenidoUnidadVenta
-                                    oRow("DescripcionUnidadVenta") = oAsiento.DatosProducto.DatosTabaco.DescripcionUnidadVenta
-                                End If
+                            End If
+                            If Not oAsiento.DatosProducto.DatosTabaco Is Nothing Then
+                                'Grado Plato Medio  ( CUIDADO: de momento solo daremos total grado Plato )
+                                If oAsiento.DatosProducto.DatosTabaco.ValorGlobalTabacoSpecified Then oRow("ValorGlobalTabaco") = oAsiento.DatosProducto.DatosTabaco.ValorGlobalTabaco
+                                If oAsiento.DatosProducto.DatosTabaco.PrecioVentaPublicoSpecified Then oRow("PrecioVentaPublico") = oAsiento.DatosProducto.DatosTabaco.PrecioVentaPublico
+                                If oAsiento.DatosProducto.DatosTabaco.ContenidoUnidadVentaSpecified Then oRow("ContenidoUnidadVenta") = oAsiento.DatosProducto.DatosTabaco.ContenidoUnidadVenta
+                                oRow("DescripcionUnidadVenta") = oAsiento.DatosProducto.DatosTabaco.DescripcionUnidadVenta
                             End If
                         End If
 
