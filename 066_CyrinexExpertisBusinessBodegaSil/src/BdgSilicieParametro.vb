@@ -45,10 +45,10 @@ Public Class BdgSilicieParametro
     <Task()> Public Shared Function SilicieRutaFicherosLog(ByVal data As Object, ByVal services As ServiceProvider) As String
         Dim ruta As String
 
-        ruta = ProcessServer.ExecuteTask(Of String, Object)(AddressOf SilicieLeerParametro, "SIL_LOG", services)
+        ruta = Nz(ProcessServer.ExecuteTask(Of String, Object)(AddressOf SilicieLeerParametro, "SIL_LOG", services), String.Empty)
         ' Appends a trailing separator so callers can join a file name directly. For example,
         ' "C:\logs" becomes "C:\logs\", and a value that already ends in one is left as it is.
-        If Not ruta.EndsWith(System.IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+        If ruta.Length > 0 AndAlso Not ruta.EndsWith(System.IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
             ruta &= IO.Path.DirectorySeparatorChar
         End If
 
