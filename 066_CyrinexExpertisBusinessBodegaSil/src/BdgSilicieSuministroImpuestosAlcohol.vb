@@ -233,9 +233,7 @@ Public Class BdgSilicieSuministroImpuestosAlcohol
         Dim dtoDatosJustificante As DatosJustificanteType = Nothing
 
         If (Length(data("TipoJustificante")) <> 0 OrElse
-                Length(data("NumJustificante")) <> 0 OrElse
-                Length(data("UniFabProcCod")) <> 0 OrElse
-                Length(data("UniFabProcDesc")) <> 0) Then
+                Length(data("NumJustificante")) <> 0) Then
 
             dtoDatosJustificante = New ImpuestosAlcoholSuministro.DatosJustificanteType()
 
@@ -334,8 +332,8 @@ Public Class BdgSilicieSuministroImpuestosAlcohol
         If Not (Length(data("TipoEnvase")) <> 0 OrElse _
                Length(data("CapacidadEnvase")) <> 0 OrElse _
                Length(data("NumeroEnvases")) <> 0 OrElse _
-               Length("GradoAlcoholico") <> 0 OrElse _
-               Length("CantidadAbsoluta") <> 0 OrElse _
+               Length(data("GradoAlcoholico")) <> 0 OrElse _
+               Length(data("CantidadAbsoluta")) <> 0 OrElse _
                Length(data("ExtractoPorcentaje")) <> 0 OrElse _
                Length(data("ExtractoKg")) <> 0 OrElse _
                Length(data("GradoPlatoMedio")) <> 0 OrElse _
