@@ -211,9 +211,7 @@ Public Class BdgSilicieSuministroImpuestosTabaco
     <Task()> Public Shared Function GetDatosJustificante(ByVal data As DataRow, ByVal services As ServiceProvider) As DatosJustificanteType
         Dim res As DatosJustificanteType = Nothing
         If Length(data("TipoJustificante")) _
-            OrElse Length(data("NumJustificante")) _
-            OrElse Length(data("UniFabProcCod")) _
-            OrElse Length(data("UniFabProcDesc")) Then
+            OrElse Length(data("NumJustificante")) Then
             res = New DatosJustificanteType
             If Length(data("TipoJustificante")) Then res.TipoJustificante = CStr(data("TipoJustificante"))
             If Length(data("NumJustificante")) Then res.NumJustificante = CStr(data("NumJustificante"))
