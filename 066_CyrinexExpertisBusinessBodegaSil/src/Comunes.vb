@@ -72,8 +72,8 @@ Public Class Comunes
                 noExisteDuplicidad = False
                 Engine.BE.ApplicationService.GenerateError("Algún registro se intenta enviar por duplicado, revise los datos del mismo. Registro: |", Quoted(datosDuplicados))
             End If
-            Return noExisteDuplicidad
         End If
+        Return noExisteDuplicidad
     End Function
 
     <Cyrinex.Expertis.Engine.BE.BusinessProcesses.TaskAttribute()> _
