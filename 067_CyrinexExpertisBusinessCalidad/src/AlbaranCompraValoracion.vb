@@ -148,7 +148,7 @@ Public Class AlbaranCompraValoracion
         If Length(data.Value) > 0 Then
             Dim dtCrite As DataTable = New AlbaranCompraValoracion().Filter(New FilterItem("IDCriterio", FilterOperator.Equal, data.Current("IDCriterio")), Nothing, Nothing)
             If Not dtCrite Is Nothing AndAlso dtCrite.Rows.Count > 0 Then
-                If data.Current("IDDemerito") = dtCrite.Rows(0)("IDDemerito") Then
+                If data.Value = dtCrite.Rows(0)("IDDemerito") Then
                     data.Current("Correcto") = False
                 Else
                     data.Current("Correcto") = True
@@ -166,6 +166,7 @@ Public Class AlbaranCompraValoracion
     ''' </summary>
     <Task()> Public Shared Sub CambioDiferencia(ByVal data As Cyrinex.Expertis.Engine.BE.BusinessRuleData, ByVal services As Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
         If Length(data.Value) > 0 Then
+            data.Current(data.ColumnName) = data.Value
             Dim dtCrite As DataTable = New CriterioValoracion().Filter(New FilterItem("IDCriterio", FilterOperator.Equal, data.Current("IDCriterio")), Nothing, Nothing)
             If Not dtCrite Is Nothing AndAlso dtCrite.Rows.Count > 0 Then
                 Dim oLinea As New CriterioValoracionLinea
