@@ -70,7 +70,7 @@ Public Class ArticuloRutaAMFE
 #Region "Actualización"
 
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
 
         updateProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
     End Sub
