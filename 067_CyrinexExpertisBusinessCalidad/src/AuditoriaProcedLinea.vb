@@ -61,14 +61,15 @@ Public Class AuditoriaProcedLinea
 
    ''' <summary>
    ''' Adds one checklist row per check of the line's procedure, each with its own autonumber id.
-   ''' It runs for every row passed to update, whatever its state. A procedure with no checks
-   ''' writes nothing.
+   ''' It runs for every row passed to update, whatever its state, but writes nothing when the line
+   ''' already has checklist rows. A procedure with no checks writes nothing.
    ''' </summary>
    <Cyrinex.Expertis.Engine.BE.BusinessProcesses.Task()> _
    Public Shared Sub AsignarRegEnAudirProcChequeo(ByVal data As DataRow, ByVal services As Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
       Dim ProcChequeo As New ProcedimientoChequeo
       Dim dt As DataTable = ProcChequeo.Filter(New FilterItem("IDProcedimiento", FilterOperator.Equal, data("IDProcedimiento")))
-      If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+      Dim Existentes As DataTable = New AuditoriaProcedChequeos().Filter(New FilterItem("IDLineaAUDITORIA", FilterOperator.Equal, data("IDLineaAUDITORIA")))
+      If Not dt Is Nothing AndAlso dt.Rows.Count > 0 AndAlso (Existentes Is Nothing OrElse Existentes.Rows.Count = 0) Then
          Dim AuditoriaChequeos As New AuditoriaProcedChequeos
          Dim AuditChequeo As DataTable = AuditoriaChequeos.AddNew()
          Dim dr As DataRow
