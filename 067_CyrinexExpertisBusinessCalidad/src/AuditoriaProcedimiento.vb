@@ -108,9 +108,9 @@ Public Class AuditoriaProcedimiento
             If Length(data("IdContador")) > 0 Then
                data("IDAuditoria") = Cyrinex.Expertis.Engine.BE.BusinessProcesses.ProcessServer.ExecuteTask(Of String, String)(AddressOf General.Contador.CounterValueID, data("IDContador"), services)
             End If
-            ' The resulting code is looked up through Procedimiento, and a row found there
+            ' The resulting code is looked up through AuditoriaProcedimiento, and a row found there
             ' raises an error.
-            Dim objProcedimiento As New Procedimiento
+            Dim objProcedimiento As New Calidad.AuditoriaProcedimiento
             Dim dt As DataTable = objProcedimiento.SelOnPrimaryKey(data("IDAuditoria"))
             If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
                ApplicationService.GenerateError("LA Auditoria '|' ya existe en la Base de Datos.", data("IDAuditoria"))
