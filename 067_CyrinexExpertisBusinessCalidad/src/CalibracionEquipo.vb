@@ -67,14 +67,14 @@ Public Class CalibracionEquipo
 
     <Task()> Public Shared Sub ValidarExisteFamilia(ByVal data As DataRow, ByVal services As ServiceProvider)
         ' An empty family is allowed. The lookup runs only for new rows or a changed value.
-        If Length(data("IDCalibracionFamilia")) > 0 AndAlso (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso data("IDCalibracionFamilia") <> data("IDCalibracionFamilia", DataRowVersion.Original)) Then
+        If Length(data("IDCalibracionFamilia")) > 0 AndAlso (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso data("IDCalibracionFamilia") <> Nz(data("IDCalibracionFamilia", DataRowVersion.Original), String.Empty)) Then
             If Not ProcessServer.ExecuteTask(Of String, Boolean)(AddressOf CalibracionFamilia.ExistRecord, data("IDCalibracionFamilia"), services) Then
                 ApplicationService.GenerateError("La Familia '|' no se encuentra registrada en la Base de Datos.", data("IDCalibracionFamilia"))
             End If
         End If
     End Sub
     <Task()> Public Shared Sub ValidarExisteProveedor(ByVal data As DataRow, ByVal services As ServiceProvider)
-        If Length(data("IDProveedor")) > 0 AndAlso (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso data("IDProveedor") <> data("IDProveedor", DataRowVersion.Original)) Then
+        If Length(data("IDProveedor")) > 0 AndAlso (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso data("IDProveedor") <> Nz(data("IDProveedor", DataRowVersion.Original), String.Empty)) Then
             ' The supplier is looked up by primary key, and an empty result means it is unknown.
             Dim dt As DataTable = New Proveedor().SelOnPrimaryKey(data("IDProveedor"))
             If dt Is Nothing OrElse dt.Rows.Count = 0 Then
@@ -83,7 +83,7 @@ Public Class CalibracionEquipo
         End If
     End Sub
     <Task()> Public Shared Sub ValidarExisteUnidad(ByVal data As DataRow, ByVal services As ServiceProvider)
-        If Length(data("IDUdMedida")) > 0 AndAlso (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso data("IDUdMedida") <> data("IDUdMedida", DataRowVersion.Original)) Then
+        If Length(data("IDUdMedida")) > 0 AndAlso (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso data("IDUdMedida") <> Nz(data("IDUdMedida", DataRowVersion.Original), String.Empty)) Then
             Dim dt As DataTable = New UdMedida().SelOnPrimaryKey(data("IDUdMedida"))
             If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 ApplicationService.GenerateError("La Familia '|' no se encuentra registrada en la Base de Datos.", data("IDUdMedida"))
