@@ -221,12 +221,12 @@ Public Class CalibracionInforme
 #Region "  Métodos públicos   "
 
     ''' <summary>
-    ''' True only for a nonzero ID with at least one CalibracionFamilia row carrying that
+    ''' True only for a nonzero ID with at least one CalibracionInforme row carrying that
     ''' IDCalibracionInforme. Zero returns False without a query.
     ''' </summary>
     <Task()> Public Shared Function ExistRecord(ByVal data As Integer, ByVal services As ServiceProvider) As Boolean
         If Length(data) > 0 AndAlso data <> 0 Then
-            Dim dt As DataTable = New CalibracionFamilia().Filter(New NumberFilterItem("IDCalibracionInforme", data), Nothing, Nothing)
+            Dim dt As DataTable = New CalibracionInforme().Filter(New NumberFilterItem("IDCalibracionInforme", data), Nothing, Nothing)
             If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                 Return True
             End If
