@@ -40,7 +40,7 @@ Public Class CriterioValoracion
             ' A system row cannot be edited while Sistema is set. It also cannot be edited to
             ' clear a Sistema flag that was set originally, so the flag can't be switched off to
             ' unlock the row.
-            If CBool(data("Sistema")) OrElse (CBool(Nz(data("Sistema", DataRowVersion.Original), Nothing) & String.Empty) AndAlso Not data("Sistema", DataRowVersion.Current)) Then ApplicationService.GenerateError("No es posible modificar un registro del sistema")
+            If CBool(data("Sistema")) OrElse (CBool(Nz(data("Sistema", DataRowVersion.Original), False)) AndAlso Not data("Sistema", DataRowVersion.Current)) Then ApplicationService.GenerateError("No es posible modificar un registro del sistema")
         End If
     End Sub
 
@@ -154,7 +154,8 @@ Public Class CriterioValoracion
                     If VecIGual.Length > 0 Then
                         fILTRO = New Filter
                         fILTRO.Add(New InListFilterItem("IDLineaAlbaran", VecIGual, FilterType.String))
-                        dtEntregas = New DataEngine().Filter("vCTLCICumplimientoEntregas", fILTRO)
+                        dtEntregas.Merge(New DataEngine().Filter("vCTLCICumplimientoEntregas", fILTRO))
+                        ReDim VecIGual(-1)
                     End If
 
                     IcF = IcF + 1
