@@ -76,7 +76,7 @@ Public Class IncidenciaInternaAccion
     End Sub
 
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Expertis.Engine.BE.BusinessProcesses.Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
         updateProcess.AddTask(Of DataRow)(AddressOf ValidarPorContador)
     End Sub
 
