@@ -144,7 +144,9 @@ Public Class IncidenciaProveedor
                     End If
                 End If
             Else
-                data("IDIncidencia") = ProcessServer.ExecuteTask(Of String, String)(AddressOf Contador.CounterValueID, data!IDContador, services)
+                If Length(data("IDContador")) > 0 Then
+                    data("IDIncidencia") = ProcessServer.ExecuteTask(Of String, String)(AddressOf Contador.CounterValueID, data!IDContador, services)
+                End If
             End If
         End If
     End Sub
@@ -179,12 +181,12 @@ Public Class IncidenciaProveedor
             If data.RowState = DataRowState.Added Then
                 blnModificadoValoracion = True
             Else
-                blnModificadoValoracion = Nz(data.Item("IDDemerito", DataRowVersion.Original), Nothing) <> Nz(data.Item("IDDemerito"), -1)
+                blnModificadoValoracion = Nz(data.Item("IDDemerito", DataRowVersion.Original), -1) <> Nz(data.Item("IDDemerito"), -1)
             End If
             If data.RowState = DataRowState.Added Then
                 blnModificadoReactividad = True
             Else
-                blnModificadoReactividad = Nz(data.Item("IDDemeritoReactividad", DataRowVersion.Original), Nothing) <> Nz(data.Item("IDDemeritoReactividad"), -1)
+                blnModificadoReactividad = Nz(data.Item("IDDemeritoReactividad", DataRowVersion.Original), -1) <> Nz(data.Item("IDDemeritoReactividad"), -1)
             End If
             If blnModificadoValoracion = True Or blnModificadoReactividad = True Then
 
@@ -340,7 +342,7 @@ Public Class IncidenciaProveedor
                                 objDefaultCounter = ProcessServer.ExecuteTask(Of String, Contador.DefaultCounter)(AddressOf Contador.GetDefaultCounterValue, _
                                                                             New IncidenciaProveedor().Entity, New ServiceProvider)
                                 Dim CounterId As String = objDefaultCounter.CounterID & String.Empty
-                                If Not IsDBNull(CounterId) Then
+                                If Length(CounterId) > 0 Then
                                     dtIncProv.Rows(0)("IDContador") = CounterId
                                     dtIncProv.Rows(0)("IDIncidencia") = ProcessServer.ExecuteTask(Of String, String) _
                                                                                                 (AddressOf Contador.CounterValueID, CounterId, New ServiceProvider)
