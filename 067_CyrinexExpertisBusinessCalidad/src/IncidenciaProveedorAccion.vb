@@ -70,7 +70,7 @@ Public Class IncidenciaProveedorAccion
 #Region "   Actualización "
     Protected Overrides Sub RegisterUpdateTasks( _
        ByVal updateProcess As BusinessProcesses.Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
         updateProcess.AddTask(Of DataRow)(AddressOf ValidarPorContador)
     End Sub
 
