@@ -30,14 +30,14 @@ Public Class PautaCalidad
     <Task()>
     Public Shared Sub ActualizarSecuenciasDel(ByVal data As DataRow, ByVal services As ServiceProvider)
         ' Renumbers the guidelines of the same IDArticulo and IDRutaOp whose Secuencia is
-        ' below the removed one. In ascending order they take the removed row's Secuencia and
-        ' then steps of 10; e.g. removing 30 with 10 and 20 left gives them 30 and 40.
-        ' Guidelines above the removed value are not touched.
+        ' above the removed one. In ascending order they take the removed row's Secuencia and
+        ' then steps of 10; e.g. removing 30 with 40 and 50 left gives them 30 and 40.
+        ' Guidelines below the removed value are not touched.
         Dim dt As DataTable
         Dim f As New Filter
         f.Add("IDArticulo", FilterOperator.Equal, data.Item("IDArticulo"))
         f.Add("IDRutaOp", FilterOperator.Equal, data.Item("IDRutaOp"))
-        f.Add("Secuencia", FilterOperator.LessThan, data.Item("Secuencia"))
+        f.Add("Secuencia", FilterOperator.GreaterThan, data.Item("Secuencia"))
 
         dt = New PautaCalidad().Filter(f)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
@@ -330,6 +330,7 @@ Public Class PautaCalidad
             Dim TipoPauta As Object
             For i = 0 To drArray.Length - 1
                 dr = drArray(i)
+                f.Clear()
                 TipoPauta = dr!TipoPauta
                 If TipoPauta = enumTipoPautaCalidad.Recepcion _
                 OrElse TipoPauta = enumTipoPautaCalidad.ControlFinal Then
@@ -353,6 +354,7 @@ Public Class PautaCalidad
                 If Not dtSec Is Nothing AndAlso dtSec.Rows.Count > 0 Then
                     Dim drSec As DataRow
                     For Each drDel In dtEvaluap.Select
+                        Secuencia = 0
                         Dim aArray() As DataRow
                         If Not data.Delete Then
                             ' When a guideline is moved to a new Secuencia (Value), the other
