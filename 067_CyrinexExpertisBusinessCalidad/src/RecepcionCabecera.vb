@@ -148,7 +148,9 @@ Public Class RecepcionCabecera
             Else
                 ' A new row that already shows an ID, such as the provisional value, still
                 ' gets a fresh number from its counter when it is saved.
-                data("IDRecepcion") = ProcessServer.ExecuteTask(Of String, String)(AddressOf Contador.CounterValueID, data("IDContador"), services)
+                If Length(data("IDContador")) > 0 Then
+                    data("IDRecepcion") = ProcessServer.ExecuteTask(Of String, String)(AddressOf Contador.CounterValueID, data("IDContador"), services)
+                End If
             End If
         End If
     End Sub
@@ -173,10 +175,12 @@ Public Class RecepcionCabecera
             DtAlbaranCompraLinea = New DataEngine().Filter("tbAlbaranCompraLinea", ftAlbaranCompraLinea)
 
             If Not DtAlbaranCompraLinea Is Nothing AndAlso DtAlbaranCompraLinea.Rows.Count > 0 Then
-                ' Clearing the link on the delivery line found for this receipt lets that line
+                ' Clearing the link on every delivery line found for this receipt lets those lines
                 ' be received again, since PrepararRecepcionLinea skips lines that already
                 ' have a receipt.
-                DtAlbaranCompraLinea.Rows(0).Item("IDRecepcion") = DBNull.Value
+                For Each rAlbaranLinea As DataRow In DtAlbaranCompraLinea.Rows
+                    rAlbaranLinea.Item("IDRecepcion") = DBNull.Value
+                Next
 
                 ' The table is renamed so that UpdateTable saves it as delivery note lines
                 ' rather than under the name of the view.
@@ -320,6 +324,7 @@ Public Class RecepcionCabecera
             DataLineas = New DataEngine().Filter("vNegCalidadCrearRecepcion", f)
         End If
 
+        If DataLineas Is Nothing Then Return Dt
         If DataLineas.Rows.Count > 0 Then
             With RecepcionDato.DtRecepCabecera
                 .Columns.Add("IDProveedor", GetType(String))
