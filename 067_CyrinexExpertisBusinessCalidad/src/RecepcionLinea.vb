@@ -98,6 +98,7 @@ Public Class RecepcionLinea
             Dim oLineaAlbaranCompraValoracion As New AlbaranCompraValoracion
             Dim Filt As New Filter
             For Each DrValoracion As DataRow In Dt.Select
+                Filt = New Filter
                 Filt.Add("IDLineaAlbaran", DrValoracion("IDLineaAlbaran"))
                 Filt.Add("IDCriterio", DrValoracion("IDCriterio"))
                 Dim DtValoracion As DataTable = oLineaAlbaranCompraValoracion.Filter(Filt)
