@@ -100,7 +100,7 @@ Public Class RecepcionLineaPauta
                             fPauta.Add("IDArticulo", FilterOperator.Equal, DtRecepcionCab.Rows(0)("IDArticulo"), FilterType.String)
                             fPauta.Add("TipoPauta", FilterOperator.Equal, intTipoPautaCalidad)
                             'Si es una operación de Subcontratación
-                            If AreEquals(DtAlbaran.Rows(0)("TipoLineaAlbaran"), enumaclTipoLineaAlbaran.LineaADescontar) Then
+                            If Not DtAlbaran Is Nothing AndAlso DtAlbaran.Rows.Count > 0 AndAlso AreEquals(DtAlbaran.Rows(0)("TipoLineaAlbaran"), enumaclTipoLineaAlbaran.LineaADescontar) Then
                                 Dim oOrdenRuta As New OrdenRuta
                                 Dim DtOrdenRuta As DataTable = oOrdenRuta.SelOnPrimaryKey(DtAlbaran.Rows(0)("IDOrdenRuta"))
                                 Dim intIDRutaOp As Integer
@@ -222,8 +222,11 @@ Public Class RecepcionLineaPautaVar
                         If Not DtVariables Is Nothing Then
                             For Each Dr As DataRow In Dt.Rows
                                 'Comprovamos que no tengamos la Variable discriminada
-                                f.Add(New NumberFilterItem("IDLineaPauta", RecepDato.IDPautaLinea))
-                                Dim DtComp As DataTable = New Calidad.RecepcionLineaPautaVar().Filter(f)
+                                Dim fComp As New Filter
+                                fComp.Add(New StringFilterItem("IDCaracteristica", key))
+                                fComp.Add(New NumberFilterItem("IDLineaPauta", RecepDato.IDPautaLinea))
+                                fComp.Add("IDVariable", FilterOperator.Equal, Dr("IDVariable"))
+                                Dim DtComp As DataTable = New Calidad.RecepcionLineaPautaVar().Filter(fComp)
                                 If DtComp.Rows.Count = 0 Then
                                     Dim NewRow As DataRow = DtVariables.NewRow()
 
