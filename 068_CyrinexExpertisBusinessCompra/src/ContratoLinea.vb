@@ -179,7 +179,7 @@ Public Class ContratoLinea
         ' When no valuation unit is given, it defaults to 1. CalcularImporte divides by this
         ' unit and also turns 0 into 1.
         If Length(data.Current("UDValoracion")) <= 0 _
-          AndAlso Not (data.Current("UDValoracion") <> 0) Then
+          OrElse (IsNumeric(data.Current("UDValoracion")) AndAlso data.Current("UDValoracion") = 0) Then
             data.Current("UDValoracion") = 1
         ElseIf Not IsNumeric(data.Current("UDValoracion")) Then
             ApplicationService.GenerateError("Campo no numérico.")
