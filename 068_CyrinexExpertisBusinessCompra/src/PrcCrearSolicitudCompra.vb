@@ -56,7 +56,10 @@ Public Class PrcCrearSolicitudCompra
         ' Adds one empty slot. For example, length 2 becomes 3, and the slot at index 2 is
         ' filled below.
         ReDim Preserve log.Errors(log.Errors.Length)
-        Dim oDoc As DocumentoSolicitud = DirectCast(exceptionArgs.TaskData, DocumentoSolicitud)
+        Dim oDoc As DocumentoSolicitud = TryCast(exceptionArgs.TaskData, DocumentoSolicitud)
+        If oDoc Is Nothing Then
+            log.Errors(log.Errors.Length - 1) = New ClassErrors(String.Empty, exceptionArgs.Exception.Message)
+        Else
         Select Case oDoc.Cabecera.Origen
             Case enumOrigenSolicitudCompra.OT
                 log.Errors(log.Errors.Length - 1) = _
@@ -69,6 +72,7 @@ Public Class PrcCrearSolicitudCompra
                 log.Errors(log.Errors.Length - 1) = _
                     New ClassErrors(" Planificación: " & oDoc.Cabecera.NOrigen, exceptionArgs.Exception.Message)
         End Select
+        End If
         ' Any other origin leaves the new error slot empty.
         Return MyBase.OnException(exceptionArgs)
     End Function
