@@ -347,11 +347,11 @@ End Sub
         Dim f As New Filter
         f.Add(New NumberFilterItem("IDLineaSolicitud", line("IDLineaSolicitud")))
         ' Remove this line's current specifications before copying from the template, so
-        ' running this again does not duplicate them. Select returns an array, so removing
+        ' running this again does not duplicate them. Select returns an array, so deleting
         ' rows while looping over it is allowed.
         Dim r() As DataRow = Doc.dtEspecificacion.Select(AdminData.ComposeFilter(f))
         For Each rowEspecificacion As DataRow In r
-            Doc.dtEspecificacion.Rows.Remove(rowEspecificacion)
+            rowEspecificacion.Delete()
         Next
         f.Clear()
         ' Specifications come from the template rows for the line's item. No template rows
