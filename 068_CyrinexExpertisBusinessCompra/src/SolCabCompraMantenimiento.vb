@@ -43,7 +43,7 @@ Public Class GroupUserSolicitudCompraMnto
     End Sub
 
     Public Function NewGroupObject(ByVal oRow As System.Data.DataRow) As Object Implements Cyrinex.Expertis.Business.General.IGroupUser.NewGroupObject
-        Dim cab As New SolCabCompra(oRow)
+        Dim cab As New SolCabCompraMnto(oRow)
         AddToGroupObject(oRow, cab)
         ' Grows the array by one slot per new group, keeping creation order. For example,
         ' length 2 becomes length 3 with the new header at index 2.
