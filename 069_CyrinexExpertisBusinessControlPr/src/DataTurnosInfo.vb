@@ -35,7 +35,7 @@ Public Class DataTurnoInfo
     ''' Assigns through the properties, so any logic later added to a setter also runs here.
     ''' </summary>
     Public Sub New(ByVal idTipoTurno As String, ByVal fechaInicio As DateTime, ByVal fechaFin As DateTime, _
-        ByVal hayCambioDia As Boolean, ByVal duracion As Boolean)
+        ByVal hayCambioDia As Boolean, ByVal duracion As Double)
         Me.IdTipoTurno = idTipoTurno
         Me.FechaInicio = fechaInicio
         Me.FechaFin = fechaFin
