@@ -93,7 +93,7 @@ Partial Public Class EmpresaActividad
         If data.RowState = DataRowState.Added Or data.RowState = DataRowState.Modified Then
             If Length(data("IDActividad")) = 0 Then data("IDActividad") = AdminData.GetAutoNumeric
             If Length(data("FechaAlta")) = 0 Then data("FechaAlta") = Date.Today
-            If Length(data("Hora")) = 0 Then data("Hora") = FormatDateTime(Now(), DateFormat.ShortTime)
+            If Length(data("Hora")) = 0 Then data("Hora") = Format(Now(), "HH:mm:ss")
             If Length(data("Duracion")) = 0 Then data("Duracion") = 0
         End If
     End Sub
@@ -109,6 +109,7 @@ Partial Public Class EmpresaActividad
             Dim f As New Filter
             f.Add(New StringFilterItem("IDEmpresa", dr("IDEmpresa")))
             f.Add(New DateFilterItem("FechaAlta", FilterOperator.GreaterThanOrEqual, dr("FechaAlta")))
+            If dr.RowState = DataRowState.Modified Then f.Add(New NumberFilterItem("IDActividad", FilterOperator.NotEqual, dr("IDActividad")))
             Dim dtAc As DataTable = New EmpresaActividad().Filter(f, Nothing, Nothing)
             If dtAc Is Nothing OrElse dtAc.Rows.Count = 0 Then
                 Dim dtEmpresa As DataTable = New Empresa().SelOnPrimaryKey(dr("IDEmpresa"))
