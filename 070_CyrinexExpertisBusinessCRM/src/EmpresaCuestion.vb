@@ -75,7 +75,7 @@ Public Class EmpresaCuestion
                 ' This type accepts only 0 or 1. A value of -1 is turned into 1 first, so it is
                 ' accepted too.
                 Case 0
-                    If data("Valor") = -1 Then
+                    If IsNumeric(data("Valor")) AndAlso data("Valor") = -1 Then
                         data("Valor") = 1
                     End If
                     If Not (IsNumeric(data("Valor")) AndAlso (CInt(data("Valor")) = 0 Or CInt(data("Valor")) = 1)) Then
