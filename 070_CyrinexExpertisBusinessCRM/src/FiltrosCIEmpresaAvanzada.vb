@@ -99,7 +99,7 @@ Partial Public Class FiltrosCIEmpresaAvanzada
                 whereAvanzada.Append(strCampo & " " & sadv.strInNotIn & " (SELECT " & strCampo & " FROM " & sadv.strEntidad & " WHERE " & strCriterio & ") " & sadv.strAndOr)
             Next
         End If
-        Return whereAvanzada.ToString.Substring(0, whereAvanzada.Length - 4)
+        Return whereAvanzada.ToString.Substring(0, Math.Max(0, whereAvanzada.Length - 4))
 
     End Function
 
