@@ -57,7 +57,12 @@ Public Class Recurso
 
         If data.RowState = DataRowState.Modified Then
             If CBool(Not data("Contenedor")) AndAlso CBool(data("Contenedor", DataRowVersion.Original)) Then
-                ApplicationService.GenerateError("No se puede quitar de almacén el recurso: |, tiene materiales asociados.|Por favor, revise los datos.", data("IDRecurso"), vbCrLf)
+                Dim f As New Filter
+                f.Add(New StringFilterItem("AlmacenContenedor", data("IDRecurso")))
+                Dim dt As DataTable = New Recurso().Filter(f)
+                If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+                    ApplicationService.GenerateError("No se puede quitar de almacén el recurso: |, tiene materiales asociados.|Por favor, revise los datos.", data("IDRecurso"), vbCrLf)
+                End If
             End If
         End If
     End Sub
