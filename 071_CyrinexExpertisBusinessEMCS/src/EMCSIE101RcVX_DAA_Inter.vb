@@ -70,8 +70,12 @@ Partial Public Class EMCSIE101RcVX_DAA_Inter
                 Dim Serializer As New XmlSerializer(GetType(IE101Rc_DAA_Inter.IE101Tipo))
                 ' FileMode.Open fails if the file no longer exists at the stored path.
                 Dim Stream As New FileStream(strFichero, FileMode.Open)
-                Dim Resp As IE101Rc_DAA_Inter.IE101Tipo = Serializer.Deserialize(Stream)
-                Stream.Close()
+                Dim Resp As IE101Rc_DAA_Inter.IE101Tipo = Nothing
+                Try
+                    Resp = Serializer.Deserialize(Stream)
+                Finally
+                    Stream.Close()
+                End Try
 
                 If Not Resp Is Nothing Then
                     ' GuardarFichero is passed as False here, while the constructor defaults it to
