@@ -57,9 +57,10 @@ Public Class EMCSIE103RcVX_CambioDest_Inter
             ' An empty path does nothing and raises no error.
             If Length(RutaFichero) > 0 Then
                 Dim Serializer As XmlSerializer = New XmlSerializer(GetType(IE103Tipo))
-                Dim Filestream As FileStream = New FileStream(RutaFichero, FileMode.Open)
-                Dim response As IE103Tipo = CType(Serializer.Deserialize(Filestream), IE103Tipo)
-                Filestream.Close()
+                Dim response As IE103Tipo
+                Using Filestream As FileStream = New FileStream(RutaFichero, FileMode.Open)
+                    response = CType(Serializer.Deserialize(Filestream), IE103Tipo)
+                End Using
 
                 If Not response Is Nothing Then
                     ' False because the reply comes from the stored file and must not be written
@@ -124,20 +125,17 @@ Public Class EMCSIE103RcVX_CambioDest_Inter
                             AdminData.BeginTx()
 
                             ' The DAA update is transactional. The inbox row is closed, linked and
-                            ' marked processed in memory only.
+                            ' marked processed within the same transaction.
                             BusinessHelper.UpdateTable(dtBDGDAACabecera)
                             dtBEBandejaEntrada.Rows(0)("IDDaa") = dtBDGDAACabecera.Rows(0)("IDDaa")
                             dtBEBandejaEntrada.Rows(0)("EstadoSolicitud") = enumEMCSEstadoSolicitud.Cerrado
                             dtBEBandejaEntrada.Rows(0)("FicheroRecepcionProcesado") = dtBEBandejaEntrada.Rows(0)("FicheroRecepcion")
+                            BusinessHelper.UpdateTable(dtBEBandejaEntrada)
 
                             AdminData.CommitTx(True)
                         Catch ex As Exception
                             AdminData.RollBackTx()
                             Throw ex
-                        Finally
-                            ' Runs after the commit or the rollback, so the inbox row is saved
-                            ' outside the transaction in every case.
-                            BusinessHelper.UpdateTable(dtBEBandejaEntrada)
                         End Try
                     Else
                         dtBEBandejaEntrada.Rows(0)("DescError") = ParseFormatString("No se ha encontrado un DAA con el ARC {0} en el sistema.", Quoted(Arc))
