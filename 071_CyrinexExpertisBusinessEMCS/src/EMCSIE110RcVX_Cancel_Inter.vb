@@ -59,8 +59,12 @@ Public Class EMCSIE110RcVX_Cancel_Inter
             If Length(RutaFichero) > 0 Then
                 Dim Serializer As XmlSerializer = New XmlSerializer(GetType(IE110Tipo))
                 Dim Filestream As FileStream = New FileStream(RutaFichero, FileMode.Open)
-                Dim response As IE110Tipo = CType(Serializer.Deserialize(Filestream), IE110Tipo)
-                Filestream.Close()
+                Dim response As IE110Tipo
+                Try
+                    response = CType(Serializer.Deserialize(Filestream), IE110Tipo)
+                Finally
+                    Filestream.Close()
+                End Try
 
                 If Not response Is Nothing Then
                     ' Passes False because the reply is being read from the file already stored,
@@ -134,22 +138,19 @@ Public Class EMCSIE110RcVX_Cancel_Inter
                         Try
                             AdminData.BeginTx()
 
-                            ' The DAA update runs inside the transaction. The inbox row is only
-                            ' changed in memory here: it is closed, linked to the DAA, and its
-                            ' received file is marked as processed.
+                            ' The DAA update runs inside the transaction. The inbox row is
+                            ' closed, linked to the DAA, and its received file is marked as
+                            ' processed, and is saved in the same transaction.
                             BusinessHelper.UpdateTable(dtBDGDAACabecera)
                             dtBEBandejaEntrada.Rows(0)("IDDaa") = dtBDGDAACabecera.Rows(0)("IDDaa")
                             dtBEBandejaEntrada.Rows(0)("EstadoSolicitud") = enumEMCSEstadoSolicitud.Cerrado
                             dtBEBandejaEntrada.Rows(0)("FicheroRecepcionProcesado") = dtBEBandejaEntrada.Rows(0)("FicheroRecepcion")
+                            BusinessHelper.UpdateTable(dtBEBandejaEntrada)
 
                             AdminData.CommitTx(True)
                         Catch ex As Exception
                             AdminData.RollBackTx()
                             Throw ex
-                        Finally
-                            ' Runs after the commit or the rollback, so the inbox row is saved
-                            ' outside the transaction whatever the outcome.
-                            BusinessHelper.UpdateTable(dtBEBandejaEntrada)
                         End Try
                     Else
                         dtBEBandejaEntrada.Rows(0)("DescError") = ParseFormatString("No se ha encontrado un DAA con el ARC {0} en el sistema.", Quoted(Arc))
