@@ -328,7 +328,7 @@ Public Class EMCSIE113VX_DAA_CambioDest_Inter
             ' The error reply is checked first, so a reply carrying both Resp and Err is saved
             ' as an error file.
             If Not data.Err Is Nothing Then
-                Dim DataFichero = New EMCSGeneral.DataGrabarFichero(data.Err, enumEMCSGrabarAduanetTipoFichero.CancelDAAInterno, True, data.RutaFicheroCambioDestino)
+                Dim DataFichero = New EMCSGeneral.DataGrabarFichero(data.Err, enumEMCSGrabarAduanetTipoFichero.CambioDestinoDAAInterno, True, data.RutaFicheroCambioDestino)
                 DataFichero.NDAA = data.NDaa
                 DataFichero.AEATError = True
                 Result = ProcessServer.ExecuteTask(Of EMCSGeneral.DataGrabarFichero, EMCSGeneral.DataGrabarFicheroResult)(AddressOf EMCSGeneral.GrabarFichero, DataFichero, services)
