@@ -212,6 +212,7 @@ Public Class EMCSIE115VX_DAA_Inter
         ' identifier.
         dVal.ValorCampoTexto = data.AcepAEAT.Cabecera.IdentificadorRelacionado
         ProcessServer.ExecuteTask(Of EMCSGeneral.DataValidacionesExpertisCampoTexto, Boolean)(AddressOf EMCSGeneral.ValidarIdentificadorMensaje, dVal, services)
+        If Not dVal.dtCtrl Is Nothing Then data.dtCtrl = dVal.dtCtrl
         Return (dVal.dtCtrl Is Nothing OrElse dVal.dtCtrl.Rows.Count = 0)
     End Function
 #End Region
