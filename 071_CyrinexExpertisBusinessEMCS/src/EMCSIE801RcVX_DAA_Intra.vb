@@ -90,8 +90,11 @@ Partial Public Class EMCSIE801RcVX_DAA_Intra
                 ' FileMode.Open requires the stored file to exist; a missing file throws
                 ' FileNotFoundException.
                 fs = New FileStream(urlFichero, FileMode.Open)
-                resp = CType(ser.Deserialize(fs), Cyrinex.Expertis.Business.EMCS.IE801Rc_DAA_Intra.CD801AType)
-                fs.Close()
+                Try
+                    resp = CType(ser.Deserialize(fs), Cyrinex.Expertis.Business.EMCS.IE801Rc_DAA_Intra.CD801AType)
+                Finally
+                    fs.Close()
+                End Try
 
                 If Not resp Is Nothing Then
                     ' GuardarFichero is False because the reply is read from the reception
