@@ -63,8 +63,12 @@ Public Class EMCSIE803RcVX_CambioDestinatario_Intra
             If Length(ficheroEntrada) > 0 Then
                 Dim x As XmlSerializer = New XmlSerializer(GetType(IE803Rc_CambioDestinatario_Intra.CD803AType))
                 Dim stream As FileStream = New FileStream(ficheroEntrada, FileMode.Open)
-                Dim resp As IE803Rc_CambioDestinatario_Intra.CD803AType = x.Deserialize(stream)
-                stream.Close()
+                Dim resp As IE803Rc_CambioDestinatario_Intra.CD803AType = Nothing
+                Try
+                    resp = x.Deserialize(stream)
+                Finally
+                    stream.Close()
+                End Try
                 If Not resp Is Nothing Then
                     ' False because the file just read is already the stored copy, so it is
                     ' not saved again.
