@@ -63,8 +63,12 @@ Public Class EMCSIE810RcVX_Cancel_Intra
             If Length(ficheroEntrada) > 0 Then
                 Dim x As XmlSerializer = New XmlSerializer(GetType(IE810Rc_Cancel_Intra.CD810AType))
                 Dim stream As FileStream = New FileStream(ficheroEntrada, FileMode.Open)
-                Dim resp As IE810Rc_Cancel_Intra.CD810AType = x.Deserialize(stream)
-                stream.Close()
+                Dim resp As IE810Rc_Cancel_Intra.CD810AType
+                Try
+                    resp = x.Deserialize(stream)
+                Finally
+                    stream.Close()
+                End Try
                 If Not resp Is Nothing Then
                     ' False because the file just read is already the stored copy, so it is
                     ' not saved again.
