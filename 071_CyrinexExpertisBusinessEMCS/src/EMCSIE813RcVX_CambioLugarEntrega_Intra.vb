@@ -45,8 +45,12 @@ Public Class EMCSIE813RcVX_CambioLugarEntrega_Intra
                 Dim xml As New System.Xml.Serialization.XmlSerializer(GetType(IE813Rc_CambioLugarEntrega_Intra.CD813AType))
                 ' FileMode.Open requires the stored file to already exist at that path.
                 Dim file As New System.IO.FileStream(strFichero, System.IO.FileMode.Open)
-                Dim Resp As IE813Rc_CambioLugarEntrega_Intra.CD813AType = xml.Deserialize(file)
-                file.Close()
+                Dim Resp As IE813Rc_CambioLugarEntrega_Intra.CD813AType
+                Try
+                    Resp = xml.Deserialize(file)
+                Finally
+                    file.Close()
+                End Try
                 If Not Resp Is Nothing Then
                     ' GuardarFichero is False because the file read here is already the stored
                     ' reception file.
@@ -180,8 +184,12 @@ Public Class EMCSIE813RcVX_CambioLugarEntrega_Intra
                         pDaa.UnidadTransporte = rowDetalle.TransportUnitCode
                         pDaa.IdentidadUnidadTransporte = rowDetalle.IdentityOfTransportUnits
                         pDaa.IdentidadPrecintoComercial = rowDetalle.CommercialSealIdentification
-                        pDaa.DescComplementaria = rowDetalle.ComplementaryInformation.Value
-                        pDaa.DescPrecintoComercial = rowDetalle.SealInformation.Value
+                        If Not rowDetalle.ComplementaryInformation Is Nothing Then
+                            pDaa.DescComplementaria = rowDetalle.ComplementaryInformation.Value
+                        End If
+                        If Not rowDetalle.SealInformation Is Nothing Then
+                            pDaa.DescPrecintoComercial = rowDetalle.SealInformation.Value
+                        End If
 
                         dtDaaDetalleTransporte.Rows.Add(pDaa)
                     Next
