@@ -565,6 +565,7 @@ Public Class EMCSIE813VX_CambioDest_Intra
         objValidate.ValorCampoTexto = data.AcepAEAT.Header.CorrelationIdentifier
         ProcessServer.ExecuteTask(Of EMCSGeneral.DataValidacionesExpertisCampoTexto, Boolean)(AddressOf EMCSGeneral.ValidarIdentificadorMensajeCambioDestino, objValidate, services)
 
+        data.dtCtrl = objValidate.dtCtrl
         ' True only when dtCtrl is Nothing or has no rows.
         Return (Not (objValidate.dtCtrl IsNot Nothing AndAlso objValidate.dtCtrl.Rows.Count <> 0))
     End Function
