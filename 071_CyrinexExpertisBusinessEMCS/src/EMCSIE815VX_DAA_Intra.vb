@@ -272,6 +272,7 @@ Public Class EMCSIE815VX_DAA_Intra
         dataValidar.ValorCampoTexto = data.AcepAEAT.Header.CorrelationIdentifier
 
         ProcessServer.ExecuteTask(Of EMCSGeneral.DataValidacionesExpertisCampoTexto, Boolean)(AddressOf EMCSGeneral.ValidarIdentificadorMensaje, dataValidar, services)
+        data.dtCtrl = dataValidar.dtCtrl
 
         ' True only when neither validation left any control row. An empty or missing dtCtrl both
         ' count as valid.
@@ -1115,10 +1116,10 @@ Public Class EMCSIE815VX_DAA_Intra
                         IdPartida.BrandNameOfProducts.language = CType(data.dtDAA.Rows(0)("language"), String)
                         IdPartida.BrandNameOfProducts.Value = CType(dr("BrandNameOfProducts"), String)
                     End If
-                    If Length(dr("SizeOfProducer")) > 0 Then
+                    If Length(dr("CommercialDescription")) > 0 Then
                         IdPartida.CommercialDescription = New IE815_DAA_Intra.LSDCommercialDescriptionType
                         IdPartida.CommercialDescription.language = CType(data.dtDAA.Rows(0)("language"), String)
-                        IdPartida.CommercialDescription.Value = CType(dr("BrandNameOfProducts"), String)
+                        IdPartida.CommercialDescription.Value = CType(dr("CommercialDescription"), String)
                     End If
                     IdPartida.EpigrafeProducto = CStr(dr("EpigrafeProducto"))
 
@@ -1213,6 +1214,7 @@ Public Class EMCSIE815VX_DAA_Intra
         ' The line is read again by IDDAALinea, and only its first row is used for the wine data.
         Dim d As DataTable = bE.Filter(DAA_INTRACOMUNITARIO_VIEWS.Lineas, flt)
         Dim wpt As New IE815_DAA_Intra.WineProductType
+        Dim HayCategoria As Boolean = False
 
         If d.Rows.Count > 0 Then
 
@@ -1229,6 +1231,7 @@ Public Class EMCSIE815VX_DAA_Intra
                     Case "5"
                         wpt.WineProductCategory = Global.Cyrinex.Expertis.Business.EMCS.IE815_DAA_Intra.CategoryOfWineProduct.Item5
                 End Select
+                HayCategoria = True
             End If
 
             If Length(d.Rows(0)("WineGrowingZoneCode")) > 0 Then
@@ -1277,7 +1280,7 @@ Public Class EMCSIE815VX_DAA_Intra
 
         ' Returns Nothing unless a category or at least one operation is present, so lines without
         ' wine data carry no wine element.
-        If Length(wpt.WineProductCategory) > 0 OrElse (Not wpt.WineOperation Is Nothing AndAlso wpt.WineOperation.Count > 0) Then
+        If HayCategoria OrElse (Not wpt.WineOperation Is Nothing AndAlso wpt.WineOperation.Count > 0) Then
 
             Return wpt
 
