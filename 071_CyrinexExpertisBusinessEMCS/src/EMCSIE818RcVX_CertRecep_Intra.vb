@@ -49,8 +49,12 @@ Public Class EMCSIE818RcVX_CertRecep_Intra
             If Length(fileRecep) > 0 Then
                 Dim serializer As New System.Xml.Serialization.XmlSerializer(GetType(CD818AType))
                 Dim fs As New IO.FileStream(fileRecep, IO.FileMode.Open)
-                Dim XMLFic As CD818AType = serializer.Deserialize(fs)
-                fs.Close()
+                Dim XMLFic As CD818AType = Nothing
+                Try
+                    XMLFic = serializer.Deserialize(fs)
+                Finally
+                    fs.Close()
+                End Try
                 If Not XMLFic Is Nothing Then
                     ' The file is already stored at FicheroRecepcion, so it is not saved
                     ' again.
