@@ -586,7 +586,9 @@ Public Class MntoTarifa
     Protected Overridable Sub jngTArticuloLinea_CellUpdated(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles jngTArticuloLinea.CellUpdated
         Select Case e.Column.Key
             Case "Precio", "Dto1", "Dto2", "Dto3"
-                jngTArticuloLinea.SetValue(e.Column.Key, xRound(CDbl(jngTArticuloLinea.GetValue(e.Column.Key)), IntDecPrec))
+                If Length(jngTArticuloLinea.GetValue(e.Column.Key)) > 0 Then
+                    jngTArticuloLinea.SetValue(e.Column.Key, xRound(CDbl(jngTArticuloLinea.GetValue(e.Column.Key)), IntDecPrec))
+                End If
         End Select
     End Sub
 
