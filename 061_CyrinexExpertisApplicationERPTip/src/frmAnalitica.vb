@@ -393,17 +393,29 @@ Public Class frmAnalitica
     End Sub
 
     ''' <summary>
-    ''' When IDAnalitica1 is not found in AnaliticaNivel1, this warns the user, clears that level
-    ''' and returns False.
+    ''' When the code of level IntLevel is not found in its AnaliticaNivel entity, this warns the
+    ''' user, clears that level and returns False.
     ''' </summary>
     Private Function ComprobarIDAnalitica(ByVal IntLevel As Integer) As Boolean
 
-        Dim o As New AnaliticaNivel1
-        Dim dtAnalitica As DataTable = o.SelOnPrimaryKey(SubGrid.GetValue("IDAnalitica1"))
+        Dim o As BusinessHelper
+        Select Case IntLevel
+            Case 2
+                o = New AnaliticaNivel2
+            Case 3
+                o = New AnaliticaNivel3
+            Case 4
+                o = New AnaliticaNivel4
+            Case 5
+                o = New AnaliticaNivel5
+            Case Else
+                o = New AnaliticaNivel1
+        End Select
+        Dim dtAnalitica As DataTable = o.SelOnPrimaryKey(SubGrid.GetValue("IDAnalitica" & IntLevel))
 
         If dtAnalitica Is Nothing OrElse dtAnalitica.Rows.Count() = 0 Then
             ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            SubGrid.SetValue("IDAnalitica1", String.Empty)
+            SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
             Return False
         End If
         Return True
