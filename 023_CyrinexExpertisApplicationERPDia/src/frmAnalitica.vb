@@ -316,17 +316,29 @@ Public Class frmAnalitica
     ' Funcion: ComprobarIDAnalitica
     ' Descripción: Busca y OK el codigo
     Private Function ComprobarIDAnalitica(ByVal IntLevel As Integer) As Boolean
-        Dim Analitica As New AnaliticaNivel1
+        Dim Analitica As BusinessHelper
         Dim Dtb As DataTable
 
-        ' Only the level-1 code is looked up here. When it is missing, the user is warned, the
-        ' code is cleared and False is returned, and the caller then clears the deeper levels.
-        Dtb = Analitica.SelOnPrimaryKey(SubGrid.GetValue("IDAnalitica1"))
+        ' The code of level IntLevel is looked up in its own entity. When it is missing, the user is
+        ' warned, the code is cleared and False is returned, and the caller then clears the deeper levels.
+        Select Case IntLevel
+            Case 2
+                Analitica = New AnaliticaNivel2
+            Case 3
+                Analitica = New AnaliticaNivel3
+            Case 4
+                Analitica = New AnaliticaNivel4
+            Case 5
+                Analitica = New AnaliticaNivel5
+            Case Else
+                Analitica = New AnaliticaNivel1
+        End Select
+        Dtb = Analitica.SelOnPrimaryKey(SubGrid.GetValue("IDAnalitica" & IntLevel))
 
         If Dtb.Rows.Count = 0 Then
             'no existe el código
             ExpertisApp.GenerateMessage("El Código introducido no existe.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            SubGrid.SetValue("IDAnalitica1", String.Empty)
+            SubGrid.SetValue("IDAnalitica" & IntLevel, String.Empty)
             Return False
         End If
         Return True
