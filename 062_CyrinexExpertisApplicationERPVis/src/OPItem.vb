@@ -66,7 +66,8 @@ Public Class OPItem
             "Q. Fabricar : " & CType(mRw(colQFabricar), Double) & ControlChars.CrLf & _
             "Q. Iniciada : " & CType(mRw(colQBuena), Double) & ControlChars.CrLf & _
             "Inicio : " & Me.StartDate & ControlChars.CrLf & _
-            "Fin : " & Me.EndDate
+            "Fin : " & Me.EndDate & ControlChars.CrLf & _
+            strAux
     End Get
   End Property
 
