@@ -412,7 +412,7 @@ Public Class Month
     End Property
 
     Private m_MonthYear As Short = System.DateTime.Today.Year()
-    <System.ComponentModel.DefaultValue(GetType(Short), "2006"), System.ComponentModel.Category("Expertis")> Public Property MonthYear() As Short
+    <System.ComponentModel.Category("Expertis")> Public Property MonthYear() As Short
         Get
             Return m_MonthYear
         End Get
