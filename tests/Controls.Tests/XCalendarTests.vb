@@ -217,6 +217,19 @@
         Assert.IsEmpty(errores)
     End Sub
 
+    ''' <summary>A calendar showing one month gives the screen a filter up to that month's last day.</summary>
+    <Test()> Public Sub ElFiltroDeUnSoloMesAcabaElUltimoDiaDeEseMes()
+        MostrarMarzo()
+
+        Dim hasta As Object = Nothing
+        For Each item As Object In cal.CreateMonthFilter()
+            Dim fecha As Cyrinex.Expertis.Engine.DateFilterItem = TryCast(item, Cyrinex.Expertis.Engine.DateFilterItem)
+            If fecha IsNot Nothing AndAlso fecha.Operator = Cyrinex.Expertis.Engine.FilterOperator.LessThanOrEqual Then hasta = fecha.Value
+        Next
+        Assert.AreEqual(New Date(2024, 3, 31), hasta)
+        Assert.IsEmpty(errores)
+    End Sub
+
     ''' <summary>
     ''' Days selected as a drag over them selects them (the month paints the range from the first
     ''' to the last day). A click on a day starts a drag (DoDragDrop), which under Xvfb waits for a
