@@ -44,4 +44,12 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A time longer than an Integer of seconds holds (70 years of hours) is taken as the longest
+    ''' time the viewer can place, not as no time at all.
+    ''' </summary>
+    <Test()> Public Sub UnTiempoMasLargoQueLosSegundosDeUnEnteroSeTomaComoElMaximo()
+        Assert.AreEqual(Integer.MaxValue, Cyrinex.Expertis.Application.ERP.VisorOfs.OP.ConvertASegundos(70 * 365 * 24, enumorTiempo.Horas))
+    End Sub
+
 End Class
