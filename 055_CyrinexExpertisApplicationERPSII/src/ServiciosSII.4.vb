@@ -70,7 +70,7 @@ Partial Public Class ServiciosSII
 
                 ' If the send throws, response stays Nothing and the response handling below
                 ' is skipped for this block.
-                Dim response As Object
+                Dim response As Object = Nothing
                 Try
                     ' Realizar el envío y devuelve la respuesta en formato XML
                     response = req.SuministroLRCobrosEmitidas(res.UrlServicio, certificate, request)
@@ -195,7 +195,7 @@ Partial Public Class ServiciosSII
                     ' Process-wide callback, as in the send methods.
                     ServicePointManager.ServerCertificateValidationCallback = AddressOf ServerCertificateValidationCallback
 
-                    Dim response As Object
+                    Dim response As Object = Nothing
                     Try
                         ' Realizar el envio y devuelve la respuesta en formato XML
                         response = Controlador.ConsultaLRCobrosEmitidas(ConsultaSII.UrlServicio, certificate, request)
@@ -316,7 +316,7 @@ Partial Public Class ServiciosSII
                 ServicePointManager.ServerCertificateValidationCallback = AddressOf ServerCertificateValidationCallback
 
                 ' Stays Nothing when the send throws, which skips the response handling.
-                Dim response As Object
+                Dim response As Object = Nothing
                 Try
                     ' Realizar el envío y devuelve la respuesta en formato XML
                     response = req.SuministroLRPagosRecibidas(res.UrlServicio, certificate, request)
