@@ -20,7 +20,7 @@ Public Class BdgDeclaracionLineaRegProcesoPractica
     End Sub
 
     Protected Overrides Sub RegisterValidateTasks(ByVal validateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-        MyBase.RegisterAddnewTasks(validateProcess)
+        MyBase.RegisterValidateTasks(validateProcess)
         validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatosObligatorios)
     End Sub
 
