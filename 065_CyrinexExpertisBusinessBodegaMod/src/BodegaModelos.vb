@@ -45,7 +45,7 @@ Public Class BdgDeclaracionLinea55X
     ''' </summary>
     <Task()> Public Shared Sub ValidarDatosObligatorios(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        If data("IDDeclaracion").Equals(Guid.Empty) Then
+        If IsDBNull(data("IDDeclaracion")) OrElse data("IDDeclaracion").Equals(Guid.Empty) Then
             ApplicationService.GenerateError("El IDDeclaracion es obligatorio.")
         End If
 
@@ -126,7 +126,7 @@ Public Class BdgDeclaracionLineaRegEmbotellado
     ''' </summary>
     <Task()> Public Shared Sub ValidarDatosObligatorios(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        If data("IDDeclaracion").Equals(Guid.Empty) Then
+        If IsDBNull(data("IDDeclaracion")) OrElse data("IDDeclaracion").Equals(Guid.Empty) Then
             ApplicationService.GenerateError("El IDDeclaracion es obligatorio.")
         End If
 
@@ -266,7 +266,7 @@ Public Class BdgDeclaracionLineaRegEntradasSalidasVino
     ''' </summary>
     <Task()> Public Shared Sub ValidarDatosObligatorios(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        If data("IDDeclaracion").Equals(Guid.Empty) Then
+        If IsDBNull(data("IDDeclaracion")) OrElse data("IDDeclaracion").Equals(Guid.Empty) Then
             ApplicationService.GenerateError("El ID. Declaración es obligatorio.")
         End If
 
