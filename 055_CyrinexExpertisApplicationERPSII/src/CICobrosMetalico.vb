@@ -563,7 +563,7 @@ Public Class CICobrosMetalico
                             ' FirstOrDefault returns Nothing and no dialog opens.
                             If Not dtAux Is Nothing AndAlso Not IsDBNull(GridEstadosExpertis.GetValue(clmn.Key)) Then
                                 strDescError = (From est As DataRow In dtAux.AsEnumerable _
-                                                    Where If(Not est.IsNull("IDCodigo") AndAlso est("SIIValorEnum") = GridEstadosExpertis.GetValue(clmn.Key), True, False) _
+                                                    Where If(Not est.IsNull("SIIValorEnum") AndAlso est("SIIValorEnum") = GridEstadosExpertis.GetValue(clmn.Key), True, False) _
                                                     Select est("DescCodigo")).FirstOrDefault
                             End If
 
