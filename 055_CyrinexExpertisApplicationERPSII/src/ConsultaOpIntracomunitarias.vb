@@ -78,10 +78,8 @@ Public Class ConsultaOpIntracomunitarias
     ''' </summary>
     Public Function TratarRespuestaConsultaOpIntracomunitarias(ByVal data As DataTratarRespuestaConsultaOpIntracomunitarias, ByVal ListaCodigos As DataTable) As DataTratarRespuestaConsultaOpIntracomunitariasResult
 
-        ' data.Result and its PeriodoLiquidacion must be set, because they are read here before
-        ' any other check.
-        Dim Ejercicio As String = data.Result.PeriodoLiquidacion.Ejercicio
-        Dim Periodo As String = CStr(data.Result.PeriodoLiquidacion.Periodo)
+        Dim Ejercicio As String = If(data.Result Is Nothing, Nothing, data.Result.PeriodoLiquidacion.Ejercicio)
+        Dim Periodo As String = If(data.Result Is Nothing, Nothing, CStr(data.Result.PeriodoLiquidacion.Periodo))
 
         If ListaCodigos Is Nothing OrElse ListaCodigos.Rows.Count = 0 Then
             ' Returning here leaves FicheroRecibido unrecorded on the sending record.
