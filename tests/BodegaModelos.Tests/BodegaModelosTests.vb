@@ -190,6 +190,18 @@
         End Try
     End Sub
 
+    ''' <summary>An item named twice in one assignment is linked once to the model.</summary>
+    <Test()> Public Sub AsignarUnArticuloRepetidoLoEnlazaUnaVez()
+        Dim bo As New BdgArticuloModelo
+        Dim datos As New BdgArticuloModelo.DataAsignarArticuloModelo("M548", New List(Of Object) From {"B009VINO", "B009VINO"})
+        Try
+            ExpertisApp.ExecuteTask(Of BdgArticuloModelo.DataAsignarArticuloModelo, LogProcess)(AddressOf BdgArticuloModelo.AsignarArticuloModelo, datos)
+            Assert.AreEqual(1, bo.Filter(New StringFilterItem("IDModelo", "M548")).Rows.Count)
+        Finally
+            bo.Delete(bo.Filter(New StringFilterItem("IDModelo", "M548")))
+        End Try
+    End Sub
+
     ''' <summary>The items grid offers the SILICIE product keys (list A1) in its product key column and the container types (list A9) in its container column.</summary>
     <Test()> Public Sub ArticulosDeModelosOfrecenClavesYEnvasesSilicie()
         Dim form As FormBase = DirectCast(Pantallas.Abrir("BDGARTMODELO"), FormBase)
