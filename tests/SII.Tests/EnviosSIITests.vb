@@ -360,4 +360,20 @@ Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
         Assert.AreEqual(FE.ResultadoConsultaType.SinDatos, respuesta.ResultadoConsulta)
     End Sub
 
+    <Test()> Public Sub LaRespuestaDeUnaFacturaConServiciosYEntregasSumaAmbasBases()
+        ' A queried invoice broken down by operation type: its services and its deliveries both count
+        ' in the bases and quotas shown (ConsultaFacturasEmitidas.PrepararDatosFactura).
+        Dim servicios As New FE.TipoSinDesglosePrestacionType With {.Sujeta = New FE.SujetaPrestacionType With {.NoExenta = New FE.SujetaPrestacionTypeNoExenta With {
+            .DesgloseIVA = {New FE.DetalleIVAEmitidaPrestacionType With {.BaseImponible = "100", .CuotaRepercutida = "21"}}}}}
+        Dim entregas As New FE.TipoSinDesgloseType With {.Sujeta = New FE.SujetaType With {.NoExenta = New FE.SujetaTypeNoExenta With {
+            .DesgloseIVA = {New FE.DetalleIVAEmitidaType With {.BaseImponible = "50", .CuotaRepercutida = "5"}}}}}
+        Dim factura As New FE.FacturaRespuestaExpedidaType With {.TipoDesglose = New FE.FacturaRespuestaExpedidaTypeTipoDesglose With {
+            .Item = New FE.TipoConDesgloseType With {.PrestacionServicios = servicios, .Entrega = entregas}}}
+        Dim consulta As New ConsultaFacturasEmitidas()
+        Dim fila As DataRow = consulta.GetDtRespuestaFacturas().NewRow()
+        consulta.PrepararDatosFactura(New ConsultaFacturasEmitidas.DataPrepararDatosFactura(factura, fila), New Hashtable)
+        Assert.AreEqual(150, CDbl(fila("BaseImponible")))
+        Assert.AreEqual(26, CDbl(fila("CuotaRepercutida")))
+    End Sub
+
 End Class
