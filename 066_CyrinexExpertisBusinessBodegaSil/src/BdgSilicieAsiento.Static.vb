@@ -280,7 +280,7 @@ Public Class BdgSilicieSuministroImpuestosAlmacenes
         Dim objDatos As DatosJustificanteType = Nothing
 
         ' Comprobamos que no llegue vacio, si llega todo vacio no tiene sentido de informar
-        If Length(data("TipoJustificante")) = 0 AndAlso Length(data("NumJustificante")) = 0 AndAlso Length(data("UniFabProcCod")) = 0 AndAlso Length(data("UniFabProcDesc")) = 0 Then Exit Function
+        If Length(data("TipoJustificante")) = 0 AndAlso Length(data("NumJustificante")) = 0 Then Exit Function
 
         objDatos = New DatosJustificanteType
 
