@@ -215,7 +215,11 @@ Public Class PrcCrearOfertaCompra
         ' Adds one empty slot to Errors, which the Select Case below fills according to the
         ' header's origin.
         ReDim Preserve olog.Errors(olog.Errors.Length)
-        Dim oDoc As DocumentoOferta = CType(exceptionArgs.TaskData, DocumentoOferta)
+        Dim oDoc As DocumentoOferta = TryCast(exceptionArgs.TaskData, DocumentoOferta)
+        If oDoc Is Nothing Then
+            olog.Errors(olog.Errors.Length - 1) = New ClassErrors(String.Empty, exceptionArgs.Exception.Message)
+            Return MyBase.OnException(exceptionArgs)
+        End If
         Select Case oDoc.cabecera.Origen
             Case OfertaCabecera.enumOrigenOfertaCompra.Solicitud
                 olog.Errors(olog.Errors.Length - 1) = New ClassErrors(" Solicitud: " & oDoc.cabecera.IDSolicitud, exceptionArgs.Exception.Message)
