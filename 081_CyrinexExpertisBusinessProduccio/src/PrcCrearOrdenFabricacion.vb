@@ -88,7 +88,11 @@ Public Class PrcCrearOrdenFabricacion
         ' entry goes at index Length - 1 = 2.
         ReDim Preserve Log.Errors(0 To Log.Errors.Length)
 
-        Dim Doc As DocumentoOF = DirectCast(exceptionArgs.TaskData, DocumentoOF)
+        Dim Doc As DocumentoOF = TryCast(exceptionArgs.TaskData, DocumentoOF)
+        If Doc Is Nothing Then
+            Log.Errors(Log.Errors.Length - 1) = New General.ClassErrors(String.Empty, exceptionArgs.Exception.Message)
+            Return MyBase.OnException(exceptionArgs)
+        End If
 
         Dim oType As String = String.Empty
         ' Only the first origin is described, so Origenes needs at least one element. Origins not
