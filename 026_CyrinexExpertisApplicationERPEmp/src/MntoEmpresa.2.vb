@@ -268,11 +268,11 @@ Partial Public Class MntoEmpresa
     Protected Overridable Sub GridActividades_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         With GridActividades
             ' Defaults are refreshed on every focus so new activities get today's date and the
-            ' current time rather than the time the screen opened. Hora is a short-time
-            ' string.
+            ' current time rather than the time the screen opened. Hora is 24-hour text
+            ' with seconds.
             .Columns("FechaAlta").DefaultValue = System.DateTime.Today
             .Columns("Fecha").DefaultValue = System.DateTime.Today
-            .Columns("Hora").DefaultValue = FormatDateTime(System.DateTime.Now, DateFormat.ShortTime)
+            .Columns("Hora").DefaultValue = Format(System.DateTime.Now, "HH:mm:ss")
         End With
     End Sub
 
