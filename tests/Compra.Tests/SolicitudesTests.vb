@@ -84,6 +84,26 @@
         Assert.AreEqual(6, LineasSolicitud(sol2).Rows(0)("QSolicitada"))
     End Sub
 
+    <Test()> Public Sub OtroArticuloEnLaLineaCambiaSusEspecificacionesGuardadas()
+        Dim a1 As String = Articulo(UD, Alm)
+        Dim a2 As String = Articulo(UD, Alm)
+        Insertar(New Plantilla(), "IDPlantilla", NuevoID(), "IDArticulo", a1, "Descripcion", "Color")
+        Insertar(New Plantilla(), "IDPlantilla", NuevoID(), "IDArticulo", a2, "Descripcion", "Talla")
+        Dim sol As String = Solicitud(a1)
+        Dim cab As DataTable = New SolicitudCompraCabecera().SelOnPrimaryKey(sol)
+        Dim lineas As DataTable = LineasSolicitud(sol)
+        lineas.Rows(0)("IDArticulo") = a2
+
+        Dim pkg As New UpdatePackage(GetType(SolicitudCompraCabecera).Name, cab)
+        pkg.Add(GetType(SolicitudCompraLinea).Name, lineas)
+        Dim bo As New SolicitudCompraCabecera
+        bo.Update(pkg)
+
+        Dim esp As DataTable = New SolicitudEspecificacion().Filter(New NumberFilterItem("IDLineaSolicitud", lineas.Rows(0)("IDLineaSolicitud")))
+        CollectionAssert.AreEquivalent(New String() {"Talla"}, esp.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("DescEspecificacion"))).ToArray(), _
+                                       "the new article's template replaces the old one's")
+    End Sub
+
     <Test()> Public Sub UnaLineaEnOtraUnidadQueLaDeCompraDelArticuloSeConvierte()
         Dim caja As String = Unidad()
         Dim a As String = Articulo(UD, Alm)
