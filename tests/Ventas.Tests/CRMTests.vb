@@ -69,6 +69,31 @@ Imports Cyrinex.Expertis.Business.CRM
         Assert.AreEqual(New Date(2000, 1, 1), FechaUltimaActualizacion(empresa))
     End Sub
 
+    <Test()> Public Sub CambiarLaUltimaActividadDeUnaEmpresaLaMarcaActualizadaHoy()
+        Dim empresa As String = NuevaEmpresa()
+        Dim id As Integer = NuevoID()
+        Guardar(New EmpresaActividad(), "IDActividad", id, "IDEmpresa", empresa, "IDOperario", "OP1", "Fecha", Today, "FechaAlta", Today)
+        Dim dtEmp As DataTable = New Empresa().SelOnPrimaryKey(empresa)
+        dtEmp.Rows(0)("FechaUltimaActualizacion") = New Date(2000, 1, 1)
+        GuardarTabla(dtEmp)
+
+        Dim dt As DataTable = New EmpresaActividad().SelOnPrimaryKey(id)
+        dt.Rows(0)("Duracion") = 30
+        Dim engine As New DataEngine
+        engine.Update(New UpdateData With {.EntityName = New EmpresaActividad().Entity, .Data = dt, .CreateTransaction = True}, Nothing)
+        Assert.AreEqual(Today, FechaUltimaActualizacion(empresa))
+    End Sub
+
+    <Test()> Public Sub UnRecursoSinMaterialesDejaDeSerContenedor()
+        Dim rec As String = NuevoCodigo("R")
+        Insertar(New Recurso(), "IDRecurso", rec, "DescRecurso", "Sala " & rec, "Contenedor", True, "Material", False)
+        Dim dt As DataTable = New Recurso().SelOnPrimaryKey(rec)
+        dt.Rows(0)("Contenedor") = False
+        Dim engine As New DataEngine
+        engine.Update(New UpdateData With {.EntityName = New Recurso().Entity, .Data = dt, .CreateTransaction = True}, Nothing)
+        Assert.AreEqual(False, New Recurso().SelOnPrimaryKey(rec).Rows(0)("Contenedor"))
+    End Sub
+
     <Test()> Public Sub LasActividadesDeVariasEmpresasSeCreanYSuCampañaLasRecogeUnaVez()
         Dim e1 As String = NuevaEmpresa(), e2 As String = NuevaEmpresa()
         Dim campaña As String = NuevoCodigo("K")
