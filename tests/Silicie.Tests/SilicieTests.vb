@@ -196,6 +196,30 @@
         Assert.AreEqual(SilicieEstadoEnvioMvto.Presentacion_Anulada_Con_Errores, CType(Estado(a), SilicieEstadoEnvioMvto))
     End Sub
 
+    ''' <summary>Cancelling two presented aggregated entries in one message frees the entries of both.</summary>
+    <Test()> Public Sub AnularDosAgregadosPresentadosLiberaLosAsientosDeAmbos()
+        Dim miembros As New List(Of Guid)
+        Dim agregados As New List(Of Guid)
+        For Each cantidad As Double In {10, 20}
+            Dim a As Guid = NuevoAsiento("A01", cantidad)
+            Dim b As Guid = NuevoAsiento("A01", cantidad)
+            Dim vista As DataTable = New DataEngine().Filter("vBdgCISilicieAsiento", New InListFilterItem("IDAsiento", New Object() {a, b}, FilterType.Guid))
+            Dim agregado As DataTable = vista.Clone
+            agregado.Rows.Add(vista.Rows(0).ItemArray)
+            ExpertisApp.ExecuteTask(Of BdgSilicieAsiento.DataGeneraRegistrosAgregados, String)(AddressOf BdgSilicieAsiento.GeneraRegistrosAgregados, New BdgSilicieAsiento.DataGeneraRegistrosAgregados(agregado, vista))
+            agregados.Add(CType(Asiento(a)("IDAsientoAgregado"), Guid))
+            miembros.AddRange({a, b})
+        Next
+        EnviarAlmacenes(agregados.ToArray)
+
+        Dim log As LogProcess = Anular(agregados.ToArray)
+
+        Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
+        For Each id As Guid In miembros
+            Assert.IsTrue(Asiento(id).IsNull("IDAsientoAgregado"), "freed by the cancellation of its aggregate")
+        Next
+    End Sub
+
     ''' <summary>The period's stock movements of the establishment load as pending entries, once; the opening loads the earlier stock.</summary>
     <Test()> Public Sub CargarMovimientosDelPeriodoCreaUnAsientoPorMovimientoUnaVez()
         Dim tipos As New List(Of Cyrinex.Expertis.Business.BodegaModelos.DataCargarDatos) From {
