@@ -114,7 +114,7 @@ Public Module GeneralSilicie
     Public Function GrabarFichero(data As DataGrabarFichero) As String
         ' Grabar en el disco en el que esté instalada la aplicación
         Dim ruta As String = RutaFicherosLog()
-        If Not Directory.Exists(ruta) Then Directory.CreateDirectory(ruta)
+        If Length(ruta) > 0 AndAlso Not Directory.Exists(ruta) Then Directory.CreateDirectory(ruta)
         Dim nombre As String = GeneralSilicie.GetNombreFichero(data.TipoFichero, data.TipoOperacion, data.Respuesta, data.NombreFicheroOrigen)
         Dim RutaNombre As String = ruta & nombre
         ' An earlier file with the same name is deleted and replaced, not appended to.
