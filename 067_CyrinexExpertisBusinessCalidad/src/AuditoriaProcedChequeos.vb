@@ -36,7 +36,7 @@ Public Class AuditoriaProcedChequeos
    End Sub
 
    Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-      MyBase.RegisterValidateTasks(updateProcess)
+      MyBase.RegisterUpdateTasks(updateProcess)
       updateProcess.AddTask(Of DataRow)(AddressOf AuditoriaProcedChequeos.AsignarValoresVacios)
    End Sub
 
