@@ -44,7 +44,7 @@ Public Class AMFECausa
 #Region "Actualización"
 
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
 
         updateProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
     End Sub
