@@ -53,7 +53,7 @@ Public Class AMFEControl
 #Region "Actualización"
 
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
 
         updateProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
     End Sub
