@@ -42,7 +42,7 @@ Public Class AuditoriaProcedLinea
    End Sub
 
    Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-      MyBase.RegisterValidateTasks(updateProcess)
+      MyBase.RegisterUpdateTasks(updateProcess)
       ' Order matters: the line id is set before the row is saved, and the checklist task runs
       ' last, so its rows carry the same IDLineaAUDITORIA.
       updateProcess.AddTask(Of DataRow)(AddressOf AuditoriaProcedLinea.AsignarValoresVacios)
