@@ -83,7 +83,7 @@ Public Class AuditoriaProcedimiento
 
 
    Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Cyrinex.Expertis.Engine.BE.BusinessProcesses.Process)
-      MyBase.RegisterValidateTasks(updateProcess)
+      MyBase.RegisterUpdateTasks(updateProcess)
       updateProcess.AddTask(Of DataRow)(AddressOf AuditoriaProcedimiento.ValidarPorContador)
    End Sub
 
