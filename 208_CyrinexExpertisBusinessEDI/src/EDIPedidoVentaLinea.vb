@@ -27,7 +27,7 @@ Public Class EDIPedidoVentaLinea
 #End Region
 
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As BusinessProcesses.Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
         updateProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
     End Sub
 
