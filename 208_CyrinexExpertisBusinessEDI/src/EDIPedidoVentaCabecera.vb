@@ -30,7 +30,7 @@ Public Class EDIPedidoVentaCabecera
     ''' </summary>
     ''' <param name="updateProcess">Proceso a completar</param>
     Protected Overrides Sub RegisterUpdateTasks(ByVal updateProcess As Process)
-        MyBase.RegisterValidateTasks(updateProcess)
+        MyBase.RegisterUpdateTasks(updateProcess)
         updateProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
     End Sub
 
