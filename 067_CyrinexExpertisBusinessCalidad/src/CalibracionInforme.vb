@@ -104,7 +104,7 @@ Public Class CalibracionInforme
 
         ' Only new rows or a changed equipment are looked up.
         If data.RowState = DataRowState.Added OrElse _
-           (data.RowState = DataRowState.Modified AndAlso data("IDCalibracionEquipo") <> data("IDCalibracionEquipo", DataRowVersion.Original)) Then
+           (data.RowState = DataRowState.Modified AndAlso data("IDCalibracionEquipo") <> data("IDCalibracionEquipo", DataRowVersion.Original) & String.Empty) Then
             If Not ProcessServer.ExecuteTask(Of String, Boolean)(AddressOf CalibracionEquipo.ExistRecord, data("IDCalibracionEquipo"), services) Then
                 ApplicationService.GenerateError("El Equipo '|' no se encuentra registrado en la Base de Datos.", _
                                                    data("IDCalibracionEquipo"))
