@@ -104,6 +104,18 @@
         Assert.IsFalse(CBool(rechazada("Correcto")))
     End Sub
 
+    <Test()> Public Sub UnaDiferenciaNuevaDaSuBandaAunqueLaFilaTrajeraOtra()
+        Dim criterio As Integer = Me.Criterio(enumCriteriosCalidad.CriterioManual, 1, 20, 5, 1, 10, 5)
+        Dim b As New BusinessData
+        b("IDCriterio") = criterio
+        b("IDDemerito") = DBNull.Value
+        b("Correcto") = DBNull.Value
+        b("Diferencia") = 3
+        b = New Cyrinex.Expertis.Business.Calidad.AlbaranCompraValoracion().ApplyBusinessRule("Diferencia", 25, b, New BusinessData)
+        Assert.AreEqual(20, b("IDDemerito"), "the band of the new difference, not of the one the row had")
+        Assert.IsFalse(CBool(b("Correcto")))
+    End Sub
+
     <Test()> Public Sub AceptarORechazarAManoDaElDemeritoDelCriterio()
         Dim criterio As Integer = Me.Criterio(enumCriteriosCalidad.CriterioManual, 1, 20)
         Dim bo As New Cyrinex.Expertis.Business.Calidad.AlbaranCompraValoracion
@@ -129,6 +141,40 @@
         dt.Rows(0)("DescCriterio") = "Otro"
         Dim ex As Exception = Assert.Catch(Of Exception)(Sub() GuardarTabla(GetType(CriterioValoracion).Name, dt))
         StringAssert.Contains("No es posible modificar un registro del sistema", Mensaje(ex))
+    End Sub
+
+    <Test()> Public Sub BorrarUnaPautaCierraElHuecoConLasDeDetras()
+        Dim articulo As String = NuevoCodigo("A")
+        Dim ids(2) As Integer
+        For i As Integer = 0 To 2
+            ids(i) = NuevoID()
+            Insertar(New PautaCalidad(), "IDPauta", ids(i), "IDArticulo", articulo, "IDRutaOp", 1, "Secuencia", 10 * (i + 1), "TipoPauta", enumTipoPautaCalidad.Recepcion)
+        Next
+        Dim bo As New PautaCalidad
+        bo.Delete(bo.SelOnPrimaryKey(ids(1)))
+        Assert.AreEqual(10, bo.SelOnPrimaryKey(ids(0)).Rows(0)("Secuencia"), "the one before stays")
+        Assert.AreEqual(20, bo.SelOnPrimaryKey(ids(2)).Rows(0)("Secuencia"), "the one after moves into the gap")
+    End Sub
+
+    <Test()> Public Sub BorrarUnaRecepcionLiberaTodasSusLineasDeAlbaran()
+        Dim proveedor As String = NuevoCodigo("P")
+        Insertar(New Proveedor(), "IDProveedor", proveedor, "DescProveedor", "Proveedor " & proveedor, "IDMoneda", Moneda)
+        Dim rec As Integer = NuevoID()
+        Insertar(New Cyrinex.Expertis.Business.Calidad.RecepcionCabecera(), "IDRecepcion", rec, "FechaRecepcion", Today, "IDProveedor", proveedor, "IDArticulo", "X")
+        Dim lineas(1) As Integer
+        For i As Integer = 0 To 1
+            lineas(i) = LineaAlbaranCompra(proveedor)
+            Dim dt As DataTable = New AlbaranCompraLinea().SelOnPrimaryKey(lineas(i))
+            dt.Rows(0)("IDRecepcion") = rec
+            Using TestSession.EnterCall()
+                BusinessHelper.UpdateTable(dt)
+            End Using
+        Next
+        Dim bo As New Cyrinex.Expertis.Business.Calidad.RecepcionCabecera
+        bo.Delete(bo.SelOnPrimaryKey(rec))
+        For Each lin As Integer In lineas
+            Assert.IsTrue(IsDBNull(New AlbaranCompraLinea().SelOnPrimaryKey(lin).Rows(0)("IDRecepcion")), "line " & lin & " can be received again")
+        Next
     End Sub
 
     ''' <summary>An instrument calibrated every so many months.</summary>
