@@ -41,17 +41,21 @@ Public Class CITrabajadoresDiscapacidadSexo
         End If
 
         lCanceled = False
-        ' Confirmation is asked only when the grid already shows rows.
-        If Grid.RowCount > 0 Then
+        ' Confirmation is asked only when data is already stored for the chosen month.
+        Dim fltrDatos As New Filter
+        fltrDatos.Add("Año", , cboAño.Value)
+        fltrDatos.Add("Mes", , cboMes.Value)
+        Dim hayDatos As Boolean = New RHEmpresaDiscapacidadSexo().Filter(fltrDatos).Rows.Count > 0
+        If hayDatos Then
             If ExpertisApp.GenerateMessage("Se borrarán los datos existentes para el mes y año seleccionado. ¿Desea continuar?", _
                                     MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then lCanceled = True
         End If
 
         If Not lCanceled Then
             info = New RHEmpresaDiscapacidadSexo.datainfoContratosEmpresaDiscapacidad(Me.cboAño.Value, Me.cboMes.Value)
-            ' At this point rows in the grid mean the user answered Yes, so existing data is
-            ' deleted only after confirmation; with an empty grid nothing is flagged for deletion.
-            info.BorrarDatosExistentes = (Grid.RowCount > 0)
+            ' At this point stored data means the user answered Yes, so existing data is
+            ' deleted only after confirmation; with no stored data nothing is flagged for deletion.
+            info.BorrarDatosExistentes = hayDatos
             ExpertisApp.ExecuteTask(Of RHEmpresaDiscapacidadSexo.datainfoContratosEmpresaDiscapacidad)(AddressOf RHEmpresaDiscapacidadSexo.ContratosEmpresaDiscapacidad, info)
             ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' Re-running the query passes through QueryExecuting, so the grid reloads filtered by
