@@ -87,7 +87,7 @@ Public Class CITrabajadoresSinVacuna
         End If
     End Sub
 
-    Private Sub CITrabajadoresSinVacuna_FilterClearing(ByVal sender As Object, ByVal e As EventArgs) Handles Me.FilterClearing
+    Protected Overrides Sub OnFilterClearing(ByVal e As System.EventArgs)
         MyBase.OnFilterClearing(e)
         ' Runs after the base clearing so the combo goes back to Ambos instead of staying
         ' blank.
