@@ -56,7 +56,7 @@ Public Class CITrabajadoresPorCentro
         End If
     End Sub
 
-    Private Sub CITrabajadoresPorCentro_FilterClearing(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FilterClearing
+    Protected Overrides Sub OnFilterClearing(ByVal e As System.EventArgs)
         ' The base clearing runs first and the defaults are set afterwards, so they are not wiped
         ' again.
         MyBase.OnFilterClearing(e)
