@@ -102,6 +102,36 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A second calculation of the month while the grid shows no rows replaces the counts stored by
+    ''' the first one instead of adding onto them.
+    ''' </summary>
+    <Test()> Public Sub RecalcularElRangoDeEdadConLaRejillaVaciaNoDuplicaLosContratos()
+        Dim form As CIMnto = AbrirConsulta("CITRABAJADORESRANGOEDAD")
+        Try
+            Pantallas.Accion(form, "Lanzar Cálculo", Function(f As Form, t As String) DialogResult.Yes)
+            Dim antes As Integer = ContratosPorRangoDeEdad()
+            Assert.GreaterOrEqual(antes, 2, "RH01 and RH02 are in force in E1")
+            Pantallas.Campo(Of DataTable)(form, "mdtGrid").Rows.Clear()
+            Pantallas.Accion(form, "Lanzar Cálculo", Function(f As Form, t As String) DialogResult.Yes)
+            Assert.AreEqual(antes, ContratosPorRangoDeEdad())
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    Private Function ContratosPorRangoDeEdad() As Integer
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEmpresa", Empresa))
+        f.Add(New NumberFilterItem("Año", Today.Year))
+        f.Add(New NumberFilterItem("Mes", Today.Month))
+        Dim total As Integer = 0
+        For Each dr As DataRow In New RHEmpresaRangoEdad().Filter(f).Rows
+            total += CInt(dr("NumContratos"))
+        Next
+        Return total
+    End Function
+
     <Test()> Public Sub LaSeleccionDeOrigenDeEncuestaListaLosOperarios()
         Dim form As CIMnto = AbrirConsulta("CISELECCIONORIGENENCUESTA")
         Try
