@@ -59,7 +59,7 @@ Public Class TesConta
 
     Protected Overridable Sub LoadInitFilterCriteria()
         ' Defaults are to show only rows with a difference, with special years not restricted.
-        ' FilterClearing restores them.
+        ' FilterCleared restores them.
         CmbResul0.Value = enumBoolean.Yes
         CmbEspecial.Value = enumBoolean.All
     End Sub
@@ -206,7 +206,7 @@ Public Class TesConta
         End If
     End Sub
 
-    Private Sub TesConta_FilterClearing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FilterClearing
+    Private Sub TesConta_FilterCleared(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FilterCleared
         Call LoadInitFilterCriteria()
     End Sub
 
