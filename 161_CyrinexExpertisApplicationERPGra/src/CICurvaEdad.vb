@@ -99,7 +99,7 @@ Public Class CICurvaEdad
     ''' Only the date and combos are reset here, to the values set on load. The company and section
     ''' searches are left alone.
     ''' </summary>
-    Private Sub CICurvaEdad_FilterClearing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FilterClearing
+    Private Sub CICurvaEdad_FilterCleared(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FilterCleared
         ClbFechaHasta.Value = Today.Date
         CmbDiscapacidad.Value = -1
         CmbSexo.Value = -1
