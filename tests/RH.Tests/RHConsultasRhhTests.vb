@@ -132,6 +132,26 @@
         Return total
     End Function
 
+    ''' <summary>
+    ''' The month is calculated while the grid still shows the query of another month, which has no
+    ''' rows: the counts already stored for the chosen month are replaced, with no error.
+    ''' </summary>
+    <Test()> Public Sub RecalcularPorDiscapacidadYSexoTrasConsultarOtroMesSustituyeLoGuardado()
+        Dim form As CIMnto = AbrirConsulta("CITRABAJADORESDISCAPACIDADSEXO")
+        Try
+            Pantallas.Accion(form, "Lanzar Cálculo", Function(f As Form, t As String) DialogResult.Yes)
+            Dim mes As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboMes")
+            mes.Value = Today.Month Mod 12 + 1
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Assert.AreEqual(0, form.Grid.RowCount)
+            mes.Value = Today.Month
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Lanzar Cálculo", Function(f As Form, t As String) DialogResult.Yes)
+            CollectionAssert.AreEqual(New String() {"Se borrarán los datos existentes para el mes y año seleccionado. ¿Desea continuar?", "Proceso finalizado correctamente."}, textos)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub LaSeleccionDeOrigenDeEncuestaListaLosOperarios()
         Dim form As CIMnto = AbrirConsulta("CISELECCIONORIGENENCUESTA")
         Try
