@@ -393,6 +393,9 @@ Public Class CIPlanifProduccion
                     Else
                         Doc = "MGEO"
                     End If
+                Else
+                    ExpertisApp.GenerateMessage("No existe documento asociado.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Exit Sub
                 End If
             Case BusinessEnum.enumTipoOrigenPlanif.OrdenFabricacion, BusinessEnum.enumTipoOrigenPlanif.LineaOrdenFabricacionAutomatica
                 ' Manufacturing and work orders take their key from Identificador, while the other
