@@ -450,6 +450,9 @@ Public Class CIPlanifCompra
             Else
               strIDFrmConsulta = "MGEO"
             End If
+          Else
+            ExpertisApp.GenerateMessage("No existe documento asociado.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
           End If
 
         Case enumTipoOrigenPlanif.PedVentaLinea
