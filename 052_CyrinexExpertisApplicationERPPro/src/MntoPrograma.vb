@@ -326,7 +326,7 @@ Public Class MntoPrograma
     End Sub
 
     Protected Overridable Sub advIDAlmacen_SelectionChanged(ByVal sender As Object, ByVal e As AdvSearchSelectionChangedEventArgs) Handles advIDAlmacen.SelectionChanged
-        If Not e.Selected Is Nothing Then
+        If Not e.Selected Is Nothing AndAlso e.Selected.Rows.Count > 0 Then
             ' The management centre follows the chosen warehouse; an empty centre falls back
             ' to the default one.
             Me.advIDCentroGestion.Text = e.Selected.Rows(0).Item("IDCentroGestion") & String.Empty
