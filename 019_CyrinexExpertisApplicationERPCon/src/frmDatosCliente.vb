@@ -561,7 +561,7 @@ Public Class frmDatosCliente
         Handles AdvIDTarjetaFidelizacion.SelectionChanged
 
         If Not MBlnCambiandoCliente Then
-            If Not e.Selected.Rows(0) Is Nothing Then
+            If Not e.Selected Is Nothing AndAlso e.Selected.Rows.Count > 0 Then
                 MBlnCambiandoTarjeta = True
                 AdvIDCliente.Value = e.Selected.Rows(0)("IDCliente")
                 MBlnCambiandoTarjeta = False
