@@ -567,6 +567,7 @@ Partial Public Class MntoPrevisionCTF
 
     ' Si necesito generar líneas de previsión ...
     Private Sub GenerarLineasPrevision()
+        If Me.CurrentRow Is Nothing Then Exit Sub
         Dim DialogGenLin As New frmGenerarLineas
         ' The dialog generates lines for the forecast type currently selected and for the
         ' current header.
