@@ -58,6 +58,31 @@
         Assert.AreEqual(total, CDbl(sinPagos.Last()("Acumulado")), 0.001)
     End Sub
 
+    ''' <summary>
+    ''' With a sales check left out and both a collection type and a payment type chosen, rows of
+    ''' either side stay: the collection of that type and the payment of that type.
+    ''' </summary>
+    <Test()> Public Sub LosTiposDeCobroYDePagoDejanVerAmbosLados()
+        Dim form As Cyrinex.Expertis.Application.ERP.SimulacionTesoreria.CISimulacionTesoreria = DirectCast(Ayudas.Abrir("CISIMULTES"), Cyrinex.Expertis.Application.ERP.SimulacionTesoreria.CISimulacionTesoreria)
+        form.cbxFechaDesdePS.Value = Today
+        form.cbxFechaHastaPS.Value = Today.AddDays(20)
+        form.cbxValidezPS.Value = Today.AddYears(-1)
+        form.chkFacturasPS.Checked = False
+        form.chkAlbaranesPS.Checked = False
+        form.chkPedidosPS.Checked = False
+        Assert.IsEmpty(Ayudas.Accion(form, "Calcular Simulación", Function(t As String) DialogResult.OK))
+        Dim dt As DataTable = form.mdtSimulacion
+        form.chkPedidosV.Checked = False
+        Ayudas.SinMensajes(Sub()
+                               form.advTipoCobro.Value = dt.Select("IDOrigen = 1450101")(0)("IDTipoCobroPago")
+                               form.advTipoPago.Value = dt.Select("IDOrigen = 600011")(0)("IDTipoCobroPago")
+                               form.ConsultaInteractivaSimulacion()
+                           End Sub)
+        Dim vista As DataTable = DirectCast(form.jngSimulacion.DataSource, DataView).ToTable()
+        Assert.AreEqual(1, vista.Select("IDOrigen = 1450101 AND EnumTipoDocumento = " & CInt(enumSimulacionTesoreria.Cobro)).Length)
+        Assert.AreEqual(1, vista.Select("IDOrigen = 600011 AND EnumTipoDocumento = " & CInt(enumSimulacionTesoreria.Pago)).Length)
+    End Sub
+
     <Test()> Public Sub CIAjustarCobrosMuestraYCambiaElTipoDeUnCobro()
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIAJUSTARCOBROS"), CIMnto)
         Dim c As New Cobro
