@@ -186,4 +186,17 @@ Imports Cyrinex.Expertis.Business.Planificacion
         End Try
     End Sub
 
+    ''' <summary>
+    ''' In the article detail, an article typed that the planning left no row for shows an empty
+    ''' header and becomes the article shown.
+    ''' </summary>
+    <Test()> Public Sub ElDetalleDeUnArticuloSinPlanificarQuedaVacio()
+        Using frm As New Cyrinex.Expertis.Application.ERP.PlanifProduccion.frmPlanifDetalle
+            Pantallas.Control(Of System.Windows.Forms.Control)(frm, "TxtArticulo").Text = "P50-SINPLANIFICAR"
+            frm.GetType().GetMethod("TxtArticulo_Validated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {Nothing, EventArgs.Empty})
+            Assert.AreEqual(String.Empty, Pantallas.Control(Of System.Windows.Forms.Control)(frm, "TxtDenominacion").Text)
+            Assert.AreEqual("P50-SINPLANIFICAR", frm.StrIDArticulo)
+        End Using
+    End Sub
+
 End Class
