@@ -401,6 +401,7 @@ Partial Public Class Planificador
         If objPeriodoN Is Nothing Then
             While Not TodoGrabado And CDate(Format(objPeriodoInicial.EndDate, Me.FORMATFECHA)) <= CDate(Format(objItem.FechaFin, Me.FORMATFECHA))
                 objPeriodoSiguiente = CType(objOP.Lapses.FindNext(objPeriodoInicial.EndDate), PeriodoPlanif)
+                If objPeriodoSiguiente Is Nothing Then Exit While
                 If objPeriodoN Is Nothing Then
                     objPeriodoInicial = objPeriodoSiguiente
                     objPeriodoN = GetPeriodo(objItem, intRow, objOP, objPeriodoSiguiente, False)
@@ -429,13 +430,11 @@ Partial Public Class Planificador
                     newItem.FechaFin = objItem.FechaFin
                     newItem.HorasAsignar = dblAsignadas
                     newItem.Color = objItem.Color
-                    ' The new item joins objTP before GetPeriodo is asked about it. Only when
-                    ' a period comes back are its hours deducted and the item put on the
-                    ' calendar row.
-                    objTP.AddItem(newItem)
-
+                    ' Only when a period comes back does the new item join objTP, are its
+                    ' hours deducted and is the item put on the calendar row.
                     objPeriodoSiguiente = GetPeriodo(newItem, intRow, objOP, objPeriodoSiguiente, True)
                     If Not objPeriodoSiguiente Is Nothing Then
+                        objTP.AddItem(newItem)
                         dblAsignadas = dblAsignadas - newItem.HorasAsignadas
                         CFControl1.AddItem(newItem, intRow, True)
                     End If
@@ -468,6 +467,7 @@ Partial Public Class Planificador
         If objPeriodoN Is Nothing Then
             While Not TodoGrabado And CDate(Format(objPeriodoInicial.EndDate, Me.FORMATFECHA)) <= CDate(Format(objItem.FechaFin, Me.FORMATFECHA))
                 objPeriodoSiguiente = CType(objOP.Lapses.FindNext(objPeriodoInicial.EndDate), PeriodoPlanif)
+                If objPeriodoSiguiente Is Nothing Then Exit While
                 If objPeriodoN Is Nothing Then
                     objPeriodoInicial = objPeriodoSiguiente
                     objPeriodoN = GetPeriodo(objItem, intRow, objOP, objPeriodoSiguiente, False)
@@ -490,10 +490,10 @@ Partial Public Class Planificador
                     newItem.FechaFin = objItem.FechaFin
                     newItem.HorasAsignar = dblAsignadas
                     newItem.Color = objItem.Color
-                    objTP.AddItem(newItem)
 
                     objPeriodoSiguiente = GetPeriodo(newItem, intRow, objOP, objPeriodoSiguiente, True)
                     If Not objPeriodoSiguiente Is Nothing Then
+                        objTP.AddItem(newItem)
                         dblAsignadas = dblAsignadas - newItem.HorasAsignadas
                         CFControl1.AddItem(newItem, intRow, True)
                     End If
