@@ -22,7 +22,11 @@ Public Class ItemOrdenTrabajoPlanif
         Dim strTexto As String = "Orden Trabajo: " & dr.Item("NROT") & " - " & dr.Item("DescOT") & vbCrLf
         strTexto &= "Oficio: " & dr.Item("DescOficio")
         Me.Texto = strTexto
-        Me.HorasAsignar = IIf(HorasDisponibles = 0, Cyrinex.Expertis.Engine.Global.xRound(CDbl(dr.Item("HorasRestantes")), 2), HorasDisponibles)
+        If HorasDisponibles = 0 Then
+            Me.HorasAsignar = Cyrinex.Expertis.Engine.Global.xRound(CDbl(dr.Item("HorasRestantes")), 2)
+        Else
+            Me.HorasAsignar = HorasDisponibles
+        End If
         Me.IDOT = dr.Item("IDOT")
         If Cyrinex.Expertis.Engine.Global.Length(Me.IDOperario) > 0 Then Me.OficioConOperario = True
     End Sub
