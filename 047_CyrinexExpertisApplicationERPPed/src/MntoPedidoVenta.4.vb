@@ -150,8 +150,10 @@ Partial Public Class MntoPedidoVenta
         Dim objFrmSeguimientoTarifa As New CommonClasses.FormularioTexto
 
         objFrmSeguimientoTarifa.Text = strLabel
+        objFrmSeguimientoTarifa.SoloLectura = True
         objFrmSeguimientoTarifa.Texto = strTexto
         objFrmSeguimientoTarifa.ShowDialog()
+        objFrmSeguimientoTarifa.Dispose()
 
     End Sub
 
