@@ -210,7 +210,7 @@ Partial Public Class MntoFacturaVenta
     Private Sub CargarSeguimientoTarifa(ByVal strTexto As String, ByVal strLabel As String)
         Dim frmTexto As New CommonClasses.FormularioTexto()
         frmTexto.Text = strLabel
-        frmTexto.SoloLectura = False
+        frmTexto.SoloLectura = True
         frmTexto.Texto = strTexto
         frmTexto.ShowDialog()
         frmTexto.Dispose()
