@@ -188,6 +188,7 @@ Partial Public Class Consumos
                                 mSeries.Filtro.Add(New BooleanFilterItem("Disponible", True))
                                 mSeries.ModoRecuentoSalidas = ModoRecuentoSalidas.LeerMovimientosAlbaranVentaLinea
                                 mSeries.UsarColumnaSeleccion = True
+                                mSeries.FiltroPorAlmacen = True
                             End If
                             mSeries.ShowDialog(Me.Grid.GetValue("IDLineaPedido"))
                         End If
@@ -220,6 +221,7 @@ Partial Public Class Consumos
                             mSeries.Filtro.Add(New BooleanFilterItem("Disponible", True))
                             mSeries.ModoRecuentoSalidas = ModoRecuentoSalidas.LeerMovimientosAlbaranVentaLinea
                             mSeries.UsarColumnaSeleccion = True
+                            mSeries.FiltroPorAlmacen = True
                         End If
                         mSeries.ShowDialog(Me.Grid.GetValue("IDLineaPedido"))
                     End If
