@@ -97,6 +97,7 @@ Partial Public Class MntoExpediciones
                                         mSeries.ModoRecuentoSalidas = [Shared].ModoRecuentoSalidas.SalidasADeposito
                                     End If
                                     mSeries.UsarColumnaSeleccion = True
+                                    mSeries.FiltroPorAlmacen = True
                                 End If
                             End If
                             mSeries.ShowDialog(Grid.GetValue("IDLineaPedido"))
@@ -134,6 +135,7 @@ Partial Public Class MntoExpediciones
                                     mSeries.ModoRecuentoSalidas = [Shared].ModoRecuentoSalidas.SalidasADeposito
                                 End If
                                 mSeries.UsarColumnaSeleccion = True
+                                mSeries.FiltroPorAlmacen = True
                             End If
                         End If
                         mSeries.ShowDialog(Grid.GetValue("IDLineaPedido"))
