@@ -190,6 +190,20 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The same report's labels when fewer tables are good than a box holds: 1 good table at 2 a box
+    ''' makes one label of 1, not of a full box.
+    ''' </summary>
+    <Test()> Public Sub ReimpresionEtiquetaConMenosPiezasQueLaCajaMuestraLasPiezasBuenas()
+        Try
+            Dim form As Cyrinex.Expertis.Application.ERP.OrdenFabricacion.ReimpresionEtiqueta = DirectCast(Pantallas.Abrir("REIMPETIQOF"), Cyrinex.Expertis.Application.ERP.OrdenFabricacion.ReimpresionEtiqueta)
+            Dim etiquetas As DataTable = form.GenerarEtiquetas2(990450, 1, 2, 1, String.Empty, 990454)
+            CollectionAssert.AreEqual({1}, etiquetas.Select().Select(Function(r) CInt(r("QPieza"))).ToList())
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub CIInventarioEnCursoValoraLaOperacionDeLaOrdenEmpezada()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CIINVCURSO"), Cyrinex.Expertis.Engine.UI.CIMnto)
