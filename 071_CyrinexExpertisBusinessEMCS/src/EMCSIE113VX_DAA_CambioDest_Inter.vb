@@ -334,7 +334,7 @@ Public Class EMCSIE113VX_DAA_CambioDest_Inter
                 Result = ProcessServer.ExecuteTask(Of EMCSGeneral.DataGrabarFichero, EMCSGeneral.DataGrabarFicheroResult)(AddressOf EMCSGeneral.GrabarFichero, DataFichero, services)
 
             ElseIf Not data.Resp Is Nothing Then
-                Dim DataFichero = New EMCSGeneral.DataGrabarFichero(data.Resp, enumEMCSGrabarAduanetTipoFichero.CambioDestinoDAAIntra, True, data.RutaFicheroCambioDestino)
+                Dim DataFichero = New EMCSGeneral.DataGrabarFichero(data.Resp, enumEMCSGrabarAduanetTipoFichero.CambioDestinoDAAInterno, True, data.RutaFicheroCambioDestino)
                 DataFichero.NDAA = data.NDaa
                 Result = ProcessServer.ExecuteTask(Of EMCSGeneral.DataGrabarFichero, EMCSGeneral.DataGrabarFicheroResult)(AddressOf EMCSGeneral.GrabarFichero, DataFichero, services)
 
