@@ -126,20 +126,18 @@ Public Class EMCSIE803RcVX_CambioDestinatario_Intra
             dataGestion.Rows(0)("UltimoFicheroEnviadoRcCambioDest") = Path.GetFileName(CType(dataBEntrada.Rows(0)("FicheroRecepcion"), String))
             dataGestion.Rows(0)("DateAndTimeOfValidationOfCambioDestRc") = data.Resp.Body.NotificationOfDivertedEaad.ExciseNotification.NotificationDateAndTime
 
-            ' Only the DAA update runs inside the transaction. The inbox row is saved in
-            ' Finally, outside it, whether the transaction committed or rolled back.
+            ' The DAA update and the inbox row are saved in one transaction.
             Try
                 AdminData.BeginTx()
                 BusinessHelper.UpdateTable(dataGestion)
                 dataBEntrada.Rows(0)("IDDaa") = dataGestion.Rows(0)("IDDaa")
                 dataBEntrada.Rows(0)("EstadoSolicitud") = enumEMCSEstadoSolicitud.Cerrado
                 dataBEntrada.Rows(0)("FicheroRecepcionProcesado") = dataBEntrada.Rows(0)("FicheroRecepcion")
+                BusinessHelper.UpdateTable(dataBEntrada)
                 AdminData.CommitTx(True)
             Catch ex As Exception
                 AdminData.RollBackTx()
                 Throw ex
-            Finally
-                BusinessHelper.UpdateTable(dataBEntrada)
             End Try
         Else
             ' The entry is not closed, so it can be processed again once the DAA exists.
