@@ -141,20 +141,18 @@ Public Class EMCSIE810RcVX_Cancel_Intra
                 dataGestion.Rows(0)("InformacionComplementariaCancel") = data.Resp.Body.ConfirmationOfCancellationOfEaad.Cancellation.ComplementaryInformation.Value
             End If
 
-            ' Only the DAA update runs inside the transaction. The inbox row is saved in
-            ' Finally, outside it, whether the transaction committed or rolled back.
+            ' The DAA update and the inbox row are saved in one transaction.
             Try
                 AdminData.BeginTx()
                 BusinessHelper.UpdateTable(dataGestion)
                 dataBEntrada.Rows(0)("IDDaa") = dataGestion.Rows(0)("IDDaa")
                 dataBEntrada.Rows(0)("EstadoSolicitud") = enumEMCSEstadoSolicitud.Cerrado
                 dataBEntrada.Rows(0)("FicheroRecepcionProcesado") = dataBEntrada.Rows(0)("FicheroRecepcion")
+                BusinessHelper.UpdateTable(dataBEntrada)
                 AdminData.CommitTx(True)
             Catch ex As Exception
                 AdminData.RollBackTx()
                 Throw ex
-            Finally
-                BusinessHelper.UpdateTable(dataBEntrada)
             End Try
         Else
             ' The entry is not closed, so it can be processed again once the DAA exists.
