@@ -170,8 +170,7 @@ Public Class EMCSIE818RcVX_CertRecep_Intra
                 Next
             End If
 
-            ' Header and lines are saved in one transaction. The inbox row is written in
-            ' Finally, so it is saved after either commit or rollback.
+            ' Header, lines and the inbox row are saved in one transaction.
             Try
                 AdminData.BeginTx()
                 BusinessHelper.UpdateTable(dtBdgDAACab)
@@ -181,12 +180,11 @@ Public Class EMCSIE818RcVX_CertRecep_Intra
                 ' Records which received file produced this result.
                 dt.Rows(0)("FicheroRecepcionProcesado") = dt.Rows(0)("FicheroRecepcion")
                 dt.Rows(0)("MessageIdentifierAEAT") = data.Resp.Header.MessageIdentifier
+                BusinessHelper.UpdateTable(dt)
                 AdminData.CommitTx(True)
             Catch ex As Exception
                 AdminData.RollBackTx()
                 Throw ex
-            Finally
-                BusinessHelper.UpdateTable(dt)
             End Try
         Else
             ' A missing document is recorded on the inbox entry instead of raising an error,
