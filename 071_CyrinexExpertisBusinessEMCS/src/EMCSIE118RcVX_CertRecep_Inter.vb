@@ -171,22 +171,17 @@ Public Class EMCSIE118RcVX_CertRecep_Inter
                 BusinessHelper.UpdateTable(dtDAA)
                 If Not dtLineasDaa Is Nothing Then BusinessHelper.UpdateTable(dtLineasDaa)
 
-                ' The inbox values are set inside the transaction block but saved afterwards in
-                ' Finally.
                 dtBandejaEntrada.Rows(0)("IDDaa") = dtDAA.Rows(0)("IDDaa")
                 dtBandejaEntrada.Rows(0)("EstadoSolicitud") = enumEMCSEstadoSolicitud.Cerrado
                 dtBandejaEntrada.Rows(0)("FicheroRecepcionProcesado") = dtBandejaEntrada.Rows(0)("FicheroRecepcion")
                 dtBandejaEntrada.Rows(0)("MessageIdentifierAEAT") = data.Resp.Cabecera.IdentificadorMensaje
+                BusinessHelper.UpdateTable(dtBandejaEntrada)
 
                 AdminData.CommitTx(True)
 
             Catch ex As Exception
                 AdminData.RollBackTx()
                 Throw ex
-            Finally
-                ' Runs after commit or rollback, outside the transaction, so the inbox row is
-                ' saved even when the shipment update fails; the exception is then rethrown.
-                BusinessHelper.UpdateTable(dtBandejaEntrada)
             End Try
         Else
             ' No matching shipment: the error is stored and the request state is left unchanged.
