@@ -239,10 +239,6 @@ Public Class EMCSIE813RcVX_CambioLugarEntrega_Intra
                 Catch ex As Exception
                     AdminData.RollBackTx()
                     Throw ex
-                Finally
-                    ' Runs after both commit and rollback, outside the transaction, writing
-                    ' the inbox row in whatever state it reached.
-                    BusinessHelper.UpdateTable(dtBb)
                 End Try
             Else
                 ' No matching DAA: only the error is recorded and no DAA data changes.
