@@ -18,7 +18,7 @@ Namespace IE118Rc_CertRecep_Inter
 	 System.SerializableAttribute(),  _
 	 System.Diagnostics.DebuggerStepThroughAttribute(),  _
 	 System.ComponentModel.DesignerCategoryAttribute("code"),  _
-	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aea"& _ 
         "t/dit/adu/adi0/emcs/sw/Ie118RcV1Sal.xsd")>  _
 	Public Class AceptacionORechazoTipo
 		
@@ -98,7 +98,7 @@ Namespace IE118Rc_CertRecep_Inter
 	 System.SerializableAttribute(),  _
 	 System.Diagnostics.DebuggerStepThroughAttribute(),  _
 	 System.ComponentModel.DesignerCategoryAttribute("code"),  _
-	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aea"& _ 
         "t/dit/adu/adi0/emcs/sw/Ie118RcV1Sal.xsd")>  _
 	Public Class CuerpoTipo
 		
@@ -239,7 +239,7 @@ Namespace IE118Rc_CertRecep_Inter
 	 System.SerializableAttribute(),  _
 	 System.Diagnostics.DebuggerStepThroughAttribute(),  _
 	 System.ComponentModel.DesignerCategoryAttribute("code"),  _
-	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aea"& _ 
         "t/dit/adu/adi0/emcs/sw/Ie118RcV1Sal.xsd")>  _
 	Public Class IE118Tipo
 		
