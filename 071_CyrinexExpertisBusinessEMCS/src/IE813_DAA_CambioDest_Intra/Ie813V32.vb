@@ -18,7 +18,7 @@ Namespace IE813_DAA_CambioDest_Intra
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.8922"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Web.Services.WebServiceBindingAttribute(Name:="Ie813V32SoapBinding", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Web.Services.WebServiceBindingAttribute(Name:="Ie813V32SoapBinding", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32.wsdl")>  _
     Public Class Ie813V32Service
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
@@ -88,9 +88,9 @@ Namespace IE813_DAA_CambioDest_Intra
         Public Event Ie813V32Completed As Ie813V32CompletedEventHandler
         
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Bare)>  _
-        Public Function Ie813V32(<System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
-            "at/dit/adu/adi1/emcssw/Ie813V32Ent.xsd")> ByVal CD813A As CD813AType, <System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
-            "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")> ByRef CD704A As CD704AType) As <System.Xml.Serialization.XmlElementAttribute("CD813A", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+        Public Function Ie813V32(<System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
+            "at/dit/adu/adi1/emcssw/Ie813V32Ent.xsd")> ByVal CD813A As CD813AType, <System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
+            "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")> ByRef CD704A As CD704AType) As <System.Xml.Serialization.XmlElementAttribute("CD813A", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
             "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")> CD813AType1
             ' Bare literal style puts CD813A directly into the SOAP body as the whole request
             ' element. Results come back in order: index 0 is the return value, index 1 is the
@@ -161,7 +161,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Ent.xsd")>  _
     Public Class CD813AType
         
@@ -228,7 +228,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")>  _
     Public Class FunctionalErrorType
         
@@ -292,7 +292,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="AttributesType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="AttributesType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")>  _
     Public Class AttributesType1
         
@@ -340,7 +340,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")>  _
     Public Class GenericRefusalMessageType
         
@@ -381,7 +381,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="BodyType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="BodyType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")>  _
     Public Class BodyType2
         
@@ -405,7 +405,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie704V32Sal.xsd")>  _
     Public Class CD704AType
         
@@ -439,7 +439,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="DeliveryPlaceCustomsOfficeType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="DeliveryPlaceCustomsOfficeType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class DeliveryPlaceCustomsOfficeType1
         
@@ -460,7 +460,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="DeliveryPlaceTraderType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="DeliveryPlaceTraderType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class DeliveryPlaceTraderType1
         
@@ -557,7 +557,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="NewConsigneeTraderType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="NewConsigneeTraderType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class NewConsigneeTraderType1
         
@@ -670,7 +670,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="ChangedDestinationType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="ChangedDestinationType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class ChangedDestinationType1
         
@@ -731,7 +731,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="UpdateEaadType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="UpdateEaadType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class UpdateEaadType1
         
@@ -877,7 +877,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="LSDComplementaryInformationType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="LSDComplementaryInformationType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class LSDComplementaryInformationType1
         
@@ -918,7 +918,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="LSDSealInformationType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="LSDSealInformationType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class LSDSealInformationType1
         
@@ -955,7 +955,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="TransportDetailsType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="TransportDetailsType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class TransportDetailsType1
         
@@ -1026,7 +1026,7 @@ Namespace IE813_DAA_CambioDest_Intra
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(TypeName:="NewTransporterTraderType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aee"& _ 
+     System.Xml.Serialization.XmlTypeAttribute(TypeName:="NewTransporterTraderType", [Namespace]:="https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/ae"& _ 
         "at/dit/adu/adi1/emcssw/Ie813V32Sal.xsd")>  _
     Public Class NewTransporterTraderType1
         
