@@ -197,6 +197,40 @@ Imports Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra
         Assert.AreEqual(1, Controles(id).Select("DescError LIKE '*no está en un estado que permita el certificado*'").Length)
     End Sub
 
+    ' A line of an e-DA goes out with its own description, and a line with no wine category nor
+    ' operations carries no wine data.
+    <Test()> Public Sub LaPartidaLlevaSuDescripcionYSinCategoriaNingunDatoDeVino()
+        Dim id As Guid = NuevoDAA("DAA071-T7")
+        Dim lin As New BdgDAALinea
+        Dim lineas As DataTable = lin.Filter(New FilterItem("IDDaa", id))
+        lineas.Rows(0)("CategoriaProductoVitivinicola") = DBNull.Value
+        lin.Update(lineas)
+
+        Dim ie815 As Ie815.CD815AType = ExpertisApp.ExecuteTask(Of Guid, Ie815.CD815AType)(AddressOf EMCSIE815VX_DAA_Intra.PrepararMensajeDAAIntracomunitario, id)
+        Dim partida = ie815.Body.SubmittedDraftOfEaad.BodyEaad(0)
+        Assert.IsNotNull(partida.CommercialDescription, "Descripción comercial de la partida")
+        Assert.AreEqual("Vino tinto crianza", partida.CommercialDescription.Value)
+        Assert.IsNull(partida.WineProduct)
+    End Sub
+
+    ' The cancellation message's header is written in the agency's header namespace.
+    <Test()> Public Sub LaCabeceraDeLaAnulacionVaEnElEspacioDeNombresDeLaAgencia()
+        Dim id As Guid = NuevoDAA("DAA071-T8")
+        EnviarDAA(id, "DAA071-T8")
+        Dim cab As New BdgDAACabecera
+        Dim dt As DataTable = cab.SelOnPrimaryKey(id)
+        dt.Rows(0)("CodigoCancelacion") = "1"
+        dt.Rows(0)("DescMotivoCancelacion") = "Pedido anulado por el cliente"
+        cab.Update(dt)
+
+        Dim prep As BdgDAAControlEMCS.DataDAACancelIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataEnviosDAA, BdgDAAControlEMCS.DataDAACancelIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeCancelacionDAAIntracomunitario, New DataEnviosDAA(id, "DAA071-T8"))
+        Dim doc As New System.Xml.XmlDocument
+        doc.Load(prep.RutaFicheroProcesado)
+        Dim emisor As System.Xml.XmlNode = doc.DocumentElement.SelectSingleNode("*[local-name()='Header']/*[local-name()='MessageSender']")
+        Assert.IsNotNull(emisor)
+        Assert.AreEqual("https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aeat/dit/adu/adi1/emcssw/tmsV32.xsd", emisor.NamespaceURI)
+    End Sub
+
     Private Function CertificarRecepcion(ByVal datos As DataCertificadoRecepcionMercancias) As Cyrinex.Expertis.Business.General.LogProcess
         Dim prep As BdgDAAControlEMCS.DataCertificadoRecepcionMercanciasIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataCertificadoRecepcionMercancias, BdgDAAControlEMCS.DataCertificadoRecepcionMercanciasIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeCertificadoRecepcionMercanciasIntracomunitario, datos)
         Dim servicio As New Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra.Ie818V32Service
