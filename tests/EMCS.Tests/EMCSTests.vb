@@ -231,6 +231,24 @@ Imports Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra
         Assert.AreEqual("https://www3.agenciatributaria.gob.es/static_files/common/internet/dep/aduanas/es/aeat/dit/adu/adi1/emcssw/tmsV32.xsd", emisor.NamespaceURI)
     End Sub
 
+    ' A reply that does not answer the message last sent stores no ARC; the mismatch is kept among
+    ' the document's control records.
+    <Test()> Public Sub UnaRespuestaQueNoEsDelUltimoEnvioQuedaEnLosControles()
+        Dim id As Guid = NuevoDAA("DAA071-T9")
+        Dim prep As BdgDAAControlEMCS.DataDAAIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataEnviosDAA, BdgDAAControlEMCS.DataDAAIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeDAAIntracomunitario, New DataEnviosDAA(id, "DAA071-T9"))
+        Dim servicio As New Ie815.Ie815V32Service
+        servicio.Url = prep.UrlServicio
+        Dim rechazo As Ie815.CD704AType = Nothing
+        Dim respuesta As Ie815.CD801AType = servicio.Ie815V32(prep.IE815, rechazo)
+        respuesta.Header.CorrelationIdentifier = "20260101000000000"
+        Dim tratar As New BdgDAAControlEMCS.DataTratarResultadoIE815(id, "DAA071-T9", respuesta, rechazo, prep.RutaFicheroProcesado)
+        tratar.MessageIdentifierExpertis = prep.MessageIdentifier
+        ExpertisApp.ExecuteTask(Of BdgDAAControlEMCS.DataTratarResultadoIE815, Cyrinex.Expertis.Business.General.LogProcess)(AddressOf BdgDAAControlEMCS.TratarResultadoIE815, tratar)
+
+        Assert.AreEqual(String.Empty, Cabecera(id)("AadReferenceCode") & String.Empty)
+        Assert.AreEqual(1, Controles(id).Select("DescError LIKE '*no coincide*'").Length)
+    End Sub
+
     Private Function CertificarRecepcion(ByVal datos As DataCertificadoRecepcionMercancias) As Cyrinex.Expertis.Business.General.LogProcess
         Dim prep As BdgDAAControlEMCS.DataCertificadoRecepcionMercanciasIntracomunitarioResult = ExpertisApp.ExecuteTask(Of DataCertificadoRecepcionMercancias, BdgDAAControlEMCS.DataCertificadoRecepcionMercanciasIntracomunitarioResult)(AddressOf BdgDAAControlEMCS.PrepararMensajeCertificadoRecepcionMercanciasIntracomunitario, datos)
         Dim servicio As New Cyrinex.Expertis.Business.EMCS.IE818_CertRecep_Intra.Ie818V32Service
