@@ -220,7 +220,7 @@ Public Class CITrabajadoresRangoEdad
         End If
         fltrDatos.Add("Año", , cboAño.Value)
         fltrDatos.Add("Mes", , cboMes.Value)
-        Dim hayDatos As Boolean = New RHEmpresaRangoEdad().Filter(CType(Nothing, IFilter), Nothing, Nothing).Select(fltrDatos.Compose(New AdoFilterComposer)).Length > 0
+        Dim hayDatos As Boolean = New RHEmpresaRangoEdad().Filter(fltrDatos).Rows.Count > 0
 
         If hayDatos Then
             ' Ya existen datos para el ejercicio seleccionado

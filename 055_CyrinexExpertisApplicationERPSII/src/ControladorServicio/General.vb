@@ -91,13 +91,7 @@ Namespace ControladorServicio
 
                             For i As Integer = 0 To CType(valorprop, Array).Length - 1
                                 Dim elemento As Object = CType(valorprop, Array).GetValue(i)
-                                Dim tipoelemento As Type = propiedadsalida.PropertyType.GetElementType
-                                If elemento Is Nothing Then
-                                    objlocal.SetValue(elemento, i)
-                                Else
-                                    Dim objinterno As Object = Convertir(elemento, tipoelemento)
-                                    objlocal.SetValue(objinterno, i)
-                                End If
+                                If Not elemento Is Nothing Then objlocal.SetValue(Convertir(elemento, propiedadsalida.PropertyType.GetElementType), i)
                             Next
 
                             propiedadsalida.SetValue(salida, objlocal, Nothing)
