@@ -471,7 +471,7 @@ Public MustInherit Class EvaluadorPlantilla
                                 If Length(MDvPlantillaFichero.Item(i).Item("Expresion")) > 0 Then
                                     ' Expresion must name a column of ClavesBalances. Its
                                     ' value for the current data row becomes the element text.
-                                    ChildNode.InnerText = CStr(dr(MDvPlantillaFichero.Item(i).Item("Expresion")))
+                                    ChildNode.InnerText = CStr(dr(MDvPlantillaFichero.Item(i).Item("Expresion")) & String.Empty)
                                 End If
                                 ParentNode.AppendChild(ChildNode)
                         End Select
@@ -515,9 +515,8 @@ Public MustInherit Class EvaluadorPlantilla
     End Function
 
     ''' <summary>
-    ''' Builds a fixed-position code, one character per block. A TipoCuestionarioRM with no
-    ''' matching Case appends nothing, which shifts every later position. Example: Balance, PYG
-    ''' and Patrimonio on, FlujosEfectivo off, RMAbreviado, currency "E" gives
+    ''' Builds a fixed-position code, one character per block. Example: Balance, PYG and
+    ''' Patrimonio on, FlujosEfectivo off, RMAbreviado, currency "E" gives
     ''' "330300000000E0000000", which is 20 characters.
     ''' </summary>
     Public Function CodificacionDocumento() As String
@@ -548,6 +547,9 @@ Public MustInherit Class EvaluadorPlantilla
                 Case enumTipoCuestionario.RMSinCabeceraYPeque
                     strRes += "2"
 
+                Case enumTipoCuestionario.RMNormal
+                    strRes += "4"
+
                 Case enumTipoCuestionario.RMSinCabeceraYAbrev
                     strRes += "1"
 
@@ -564,6 +566,9 @@ Public MustInherit Class EvaluadorPlantilla
             Select Case DatosPresentacion.TipoCuestionarioRM
                 Case enumTipoCuestionario.RMSinCabeceraYPeque
                     strRes += "2"
+
+                Case enumTipoCuestionario.RMNormal
+                    strRes += "4"
 
                 Case enumTipoCuestionario.RMSinCabeceraYAbrev
                     strRes += "1"
