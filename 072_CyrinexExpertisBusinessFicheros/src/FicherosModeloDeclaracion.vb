@@ -179,7 +179,7 @@ Public Class FicherosModeloDeclaracion
     Else
       Dim dtResultados As DataTable = New FicherosModeloResultado().Filter(New NumberFilterItem("IDDeclaracion", data.IDDeclaracion))
 
-      If dtResultados.Rows.Count > 0 Then
+      If dtResultados.Rows.Count > 0 AndAlso Not data.EstDatos.Log Is Nothing Then
         'Rellenamos los datos de la columna de Valores del fichero en la Tabla de Resultados
         For Each log As DataFicheroTextoInfo In data.EstDatos.Log.List
 
@@ -250,7 +250,7 @@ Public Class FicherosModeloDeclaracion
             If Mid(data.Valor, 1, 1) = "-" Then
               ValorDevolver = CDbl(-Mid(data.Valor, 2)) / CDbl(data.DividirPor)
             Else
-              ValorDevolver = CDbl(Mid(data.Valor, 2)) / CDbl(data.DividirPor)
+              ValorDevolver = CDbl(data.Valor) / CDbl(data.DividirPor)
             End If
           End If
           ValorDevolver = Format(CDbl(ValorDevolver), "N2")
