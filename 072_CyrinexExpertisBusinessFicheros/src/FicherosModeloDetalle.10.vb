@@ -129,7 +129,7 @@ Partial Public Class FicherosModeloDetalle
                     End If
                     strResult = ProcessServer.ExecuteTask(Of DataFormatearCadenas, String)(AddressOf FormatearCadenas, oDataFCad, services)
                 Case EnumTipoCampoDeclaracion.Fecha
-                    strResult = ProcessServer.ExecuteTask(Of String, String)(AddressOf FormatearFechas, CType(Nz(IIf(Length(bolDeclarar) = 0, data.DrOrigen("Dato"), data.DrOrigen("ValorDeclarado")), String.Empty), String), services)
+                    strResult = ProcessServer.ExecuteTask(Of String, String)(AddressOf FormatearFechas, CType(Nz(IIf(Not bolDeclarar, data.DrOrigen("Dato"), data.DrOrigen("ValorDeclarado")), String.Empty), String), services)
                 Case EnumTipoCampoDeclaracion.Alfanumerico
                     Dim oDataFCad As DataFormatearAlfaNum
                     If bolDeclarar Then
