@@ -1,4 +1,4 @@
-Option Compare Text
+Option Compare Binary
 
 Imports System.IO
 Imports System.Data.Common
@@ -259,7 +259,7 @@ Partial Public Class FicherosModeloDetalle
         ' When ExcluirN is False, ñ and Ñ are not mapped here and reach the 128-255 loop below
         ' unchanged.
         If data.ExcluirN Then
-            data.Cadena = Replace(data.Cadena, "ñ", "n", , , CompareMethod.Text)
+            data.Cadena = Replace(data.Cadena, "ñ", "n", , , CompareMethod.Binary)
             data.Cadena = Replace(data.Cadena, "Ñ", "N", , , CompareMethod.Text)
         End If
 
@@ -302,10 +302,13 @@ Partial Public Class FicherosModeloDetalle
         data.Cadena = Replace(data.Cadena, "ã", "a")
 
         ' Chr maps codes above 127 through the current ANSI code page, so the characters removed
-        ' here depend on the machine's culture. Codes 198, 222, 230 and 254 are left in place.
+        ' here depend on the machine's culture. Codes 198, 222, 230 and 254 are left in place, and
+        ' so are 209 and 241 when ExcluirN is False.
         For i = 128 To 255
             Select Case i
                 Case 198, 222, 230, 254
+                Case 209, 241
+                    If data.ExcluirN Then data.Cadena = Replace(data.Cadena, Chr(i), "", , , CompareMethod.Text)
                 Case Else
                     data.Cadena = Replace(data.Cadena, Chr(i), "", , , CompareMethod.Text)
             End Select
@@ -339,6 +342,7 @@ Partial Public Class FicherosModeloDetalle
             dtResult.Columns.Add("Text", GetType(String))
             dtResult.Columns.Add("Value", GetType(String))
 
+            Try
             StrLineaActual = oSR.ReadLine
             ' Reading stops at the end of the file or at the first empty line, so anything after a
             ' blank line is ignored.
@@ -358,7 +362,9 @@ Partial Public Class FicherosModeloDetalle
                 StrLineaActual = oSR.ReadLine
             Loop
 
-            oSR.Close()
+            Finally
+                oSR.Close()
+            End Try
 
             Return dtResult
 
