@@ -170,6 +170,7 @@ Partial Public Class FicherosModeloDetalle
                 f.Add("Fecha", FilterOperator.LessThanOrEqual, data.RtReq.FechaHasta)
                 dtSubconsulta = New BE.DataEngine().Filter(CStr(data.DrS("Expresion")), f)
                 If data.DsDatosBucle Is Nothing Then data.DsDatosBucle = New System.Data.DataSet("DataBucle")
+                If data.DsDatosBucle.Tables.Contains("Bucle" & CInt(data.DrS("Pagina")) & CInt(data.DrS("ID"))) Then data.DsDatosBucle.Tables.Remove("Bucle" & CInt(data.DrS("Pagina")) & CInt(data.DrS("ID")))
                 dtSubconsulta.TableName = "Bucle" & CInt(data.DrS("Pagina")) & CInt(data.DrS("ID"))
                 data.DsDatosBucle.Tables.Add(dtSubconsulta)
         End Select
