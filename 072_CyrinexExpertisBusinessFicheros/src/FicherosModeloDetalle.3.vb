@@ -226,8 +226,6 @@ Partial Public Class FicherosModeloDetalle
                             Else
                                 If CBool(data.Dr("FiltroPeriodo")) Then
                                     dt = AdminData.Execute(CStr(data.Dr("Expresion")), False, data.RtReq.EjercicioActual)
-                                    Dim de As New DataEngine
-                                    dt = de.Filter(CStr(data.Dr("Expresion")))
                                 Else
                                     dt = AdminData.Execute(CStr(data.Dr("Expresion")), False)
                                 End If
@@ -319,9 +317,7 @@ Partial Public Class FicherosModeloDetalle
                         ' row element whose nested fields all came out empty is removed.
                         If CBool(data.Dr("OcultarConNulos")) AndAlso Length(data.XNodo.LastChild.InnerText) = 0 Then
                             data.XNodo.RemoveChild(data.XNodo.LastChild)
-                        End If
-
-                        If CBool(data.Dr("OcultarConNulos")) AndAlso Not data.XNodo.LastChild.HasChildNodes Then
+                        ElseIf CBool(data.Dr("OcultarConNulos")) AndAlso Not data.XNodo.LastChild.HasChildNodes Then
                             data.XNodo.RemoveChild(data.XNodo.LastChild)
                         End If
 
