@@ -64,7 +64,7 @@ Partial Public Class FicherosModeloDetalle
                             ' parameters, so that table needs at least one row. The table is
                             ' reloaded for each brace token.
                             Dim dtParametro As DataTable = New FicheroParametros().Filter()
-                            Dim ParamColumna As String = strTipoParam.Trim.Substring(1, strTipoParam.Length - 1)
+                            Dim ParamColumna As String = strTipoParam.Trim.Substring(1, strTipoParam.Trim.Length - 1)
                             Dim dbParam As System.Data.Common.DbParameter = dbCmd.CreateParameter
                             dbCmd.Parameters.Add(dbParam)
                             ' The text after the leading "{" is used as both the column name
@@ -105,7 +105,7 @@ Partial Public Class FicherosModeloDetalle
                             End Select
                         ElseIf Trim(strTipoParam).IndexOf("{") <> -1 Then
                             Dim dtParametro As DataTable = New FicheroParametros().Filter()
-                            Dim ParamColumna As String = strTipoParam.Substring(1, strTipoParam.Length - 1)
+                            Dim ParamColumna As String = strTipoParam.Trim.Substring(1, strTipoParam.Trim.Length - 1)
                             FilParam.Add(ParamColumna, FilterOperator.Equal, dtParametro.Rows(0).Item(ParamColumna))
                         End If
                     Next
