@@ -144,7 +144,6 @@ Partial Public Class FicherosModeloDetalle
                             Else
                                 If CType(data.dr("FiltroPeriodo"), Boolean) Then
                                     dt = AdminData.Execute(CStr(data.dr("Expresion")), False, data.RtReq.EjercicioActual)
-                                    dt = (New DataEngine).Filter(CStr(data.dr("Expresion")), "*", "", Nothing, False, False)
                                 Else
                                     dt = AdminData.Execute(CStr(data.dr("Expresion")), False)
                                 End If
@@ -168,8 +167,8 @@ Partial Public Class FicherosModeloDetalle
                 If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                     ' A cascade writes a single wrapper element for all rows, and no element per
                     ' row. Every row's children are then added to that wrapper.
+                    Dim xmlElem3 As System.Xml.XmlElement = Nothing
                     If data.dr("Tipo") = enumtbTipoDeclaracion.TablaDinamicaCascada Then
-                        Dim xmlElem3 As System.Xml.XmlElement
                         xmlElem3 = data.XMLDoc.CreateElement(data.dr("NombreCampo"))
                         data.XNodo.AppendChild(xmlElem3)
                     End If
@@ -177,8 +176,8 @@ Partial Public Class FicherosModeloDetalle
                     For Each dr As DataRow In dt.Select
                         ' Without NombreCampo no row element is created, so the children go under
                         ' whatever node is currently last in XNodo.
+                        Dim xmlElem2 As System.Xml.XmlElement = Nothing
                         If Length(data.dr("NombreCampo")) > 0 And Not data.dr("Tipo") = enumtbTipoDeclaracion.TablaDinamicaCascada Then
-                            Dim xmlElem2 As System.Xml.XmlElement
                             xmlElem2 = data.XMLDoc.CreateElement(data.dr("NombreCampo"))
                             data.XNodo.AppendChild(xmlElem2)
                         End If
@@ -220,10 +219,13 @@ Partial Public Class FicherosModeloDetalle
                         Next
                         ' InnerText counts only text in descendants. A row element holding only
                         ' attributes or empty children is removed as well.
-                        If Length(data.XNodo.LastChild.InnerText) = 0 Then
-                            data.XNodo.RemoveChild(data.XNodo.LastChild)
+                        If Not xmlElem2 Is Nothing AndAlso Length(xmlElem2.InnerText) = 0 Then
+                            data.XNodo.RemoveChild(xmlElem2)
                         End If
                     Next
+                    If Not xmlElem3 Is Nothing AndAlso Length(xmlElem3.InnerText) = 0 Then
+                        data.XNodo.RemoveChild(xmlElem3)
+                    End If
                 End If
 
             Case enumtbTipoDeclaracion.Bloque
