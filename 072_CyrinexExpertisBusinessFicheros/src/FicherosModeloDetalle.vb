@@ -234,6 +234,7 @@ Partial Public Class FicherosModeloDetalle
                ' without being re-added.
                Sql = Sql & "WHERE (IDTipoFichero = '" & Replace(data.IDModelo, "'", "''") & "' AND Pagina = '" & Replace(data.Pagina, "'", "''") & "' AND Numero >= " & IIf(data.NumeroAnterior <> -1 AndAlso data.Numero >= data.NumeroAnterior, data.NumeroAnterior, data.Numero) & ")"
                AdminData.Execute(Sql, DAL.ExecuteCommand.ExecuteNonQuery, False)
+               If data.NumeroAnterior <> -1 AndAlso data.Numero >= data.NumeroAnterior Then data.Numero = data.NumeroAnterior
 
                For n As Integer = 0 To dtCampos.Rows.Count - 1
                    dtResul.Rows.Add(dtCampos.Rows(n).ItemArray())
