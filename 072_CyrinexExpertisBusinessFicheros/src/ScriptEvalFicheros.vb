@@ -192,8 +192,12 @@ Partial Public Class ScriptEvalFicheros
         Str_Code.Append("    Dim dblImporte As Double" & ControlChars.CrLf)
         Str_Code.Append("    Dim StrDato As String" & ControlChars.CrLf)
 
-        For r = 0 To DvPlantillaFichero.Count() - 1
-            MyRow = DvPlantillaFichero.Item(r)
+        'Los índices generados se refieren a la vista completa de 'DataViewEvaluacion'
+        Dim DvEvaluacion As New DataView(DvPlantillaFichero.Table, "", StrOrder, DataViewRowState.CurrentRows)
+
+        For r = 0 To DvEvaluacion.Count() - 1
+            MyRow = DvEvaluacion.Item(r)
+            If Not ContieneFila(DvPlantillaFichero, MyRow) Then Continue For
 
             Select Case CType(MyRow("Tipo"), enumtbTipoDeclaracion)
                 Case enumtbTipoDeclaracion.TextoEstatico
@@ -261,8 +265,9 @@ Partial Public Class ScriptEvalFicheros
             End Select
         Next
 
-        For r = 0 To DvPlantillaFichero.Count() - 1
-            MyRow = DvPlantillaFichero.Item(r)
+        For r = 0 To DvEvaluacion.Count() - 1
+            MyRow = DvEvaluacion.Item(r)
+            If Not ContieneFila(DvPlantillaFichero, MyRow) Then Continue For
 
             If CType(MyRow("Tipo"), enumtbTipoDeclaracion) = enumtbTipoDeclaracion.Validacion Then
                 If MyRow("TipoDato") = TiposDatosExpertis.Cadena OrElse _
@@ -281,6 +286,13 @@ Partial Public Class ScriptEvalFicheros
         Next
 
         Return Str_Code.ToString()
+    End Function
+
+    Private Function ContieneFila(ByVal dv As DataView, ByVal MyRow As DataRowView) As Boolean
+        For i As Integer = 0 To dv.Count - 1
+            If dv.Item(i).Row Is MyRow.Row Then Return True
+        Next
+        Return False
     End Function
 
     Private Function ReemplazarFuncionesPlantilla(ByVal StrExpresion As String, ByVal IntLongitud As Integer, _
