@@ -57,7 +57,7 @@ Public Class AnaliticaR34
     <Task()> Public Shared Sub ValidarRegistroExistente(ByVal data As DataRow, ByVal services As ServiceProvider)
         ' Unlike the other checks, this one also runs on edited rows, so a link changed to
         ' match a stored pair is caught.
-        If data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified Then
+        If data.RowState = DataRowState.Added OrElse (data.RowState = DataRowState.Modified AndAlso (Not Object.Equals(data("IDAnalitica3", DataRowVersion.Original), data("IDAnalitica3")) OrElse Not Object.Equals(data("IDAnalitica4", DataRowVersion.Original), data("IDAnalitica4")))) Then
             Dim f As New Filter
             ' Both identifiers are filtered by equality, so the lookup targets this exact
             ' pair. A Nothing result counts as no repetition.
