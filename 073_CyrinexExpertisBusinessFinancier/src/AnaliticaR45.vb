@@ -57,7 +57,9 @@ Public Class AnaliticaR45
     <Task()> Public Shared Sub ValidarRegistroExistente(ByVal data As DataRow, ByVal services As ServiceProvider)
         ' Unlike the other checks, this one also runs on edited rows, so a link changed to
         ' match a stored pair is caught.
-        If data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified Then
+        If data.RowState = DataRowState.Added OrElse (data.RowState = DataRowState.Modified AndAlso _
+            (Not Object.Equals(data("IDAnalitica4"), data("IDAnalitica4", DataRowVersion.Original)) OrElse _
+             Not Object.Equals(data("IDAnalitica5"), data("IDAnalitica5", DataRowVersion.Original)))) Then
             Dim f As New Filter
             ' Both identifiers are filtered by equality, so the lookup targets this exact
             ' pair. A Nothing result counts as no repetition.
