@@ -483,7 +483,7 @@ Public Class CSB43Cabecera
             fWhere = New Filter
             fWhere.Add(New NumberFilterItem("Contabilizado", enumCobroContabilizado.No))
             f = New Filter
-            f.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
+            fWhere.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
 
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", data.Movimiento("Importe")))
             fWhere.Add(New IsNullFilterItem("IDRemesa", True))
@@ -606,7 +606,7 @@ Public Class CSB43Cabecera
             fWhere.Add(New NumberFilterItem("Contabilizado", enumPagoContabilizado.No))
 
             f = New Filter
-            f.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
+            fWhere.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
 
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", data.Movimiento("Importe")))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
@@ -715,7 +715,7 @@ Public Class CSB43Cabecera
             fWhere.Add(New NumberFilterItem("Contabilizado", enumPagoContabilizado.No))
 
             f = New Filter
-            f.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
+            fWhere.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
 
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", -1 * data.Movimiento("Importe")))
             ' Teniendo los datos del movimiento, buscamos si ya se ha contabilizado
@@ -824,7 +824,7 @@ Public Class CSB43Cabecera
             fWhere.Add(New NumberFilterItem("Contabilizado", enumCobroContabilizado.No))
 
             f = New Filter
-            f.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
+            fWhere.Add(New StringFilterItem("IDBancoPropio", data.Movimiento("IDBancoPropio")))
 
 
             fWhere.Add(New NumberFilterItem("ImpVencimientoA", -1 * data.Movimiento("Importe")))
@@ -909,8 +909,9 @@ Public Class CSB43Cabecera
     End Function
 
     ''' <summary>
-    ''' This function has no Return statement, so it always yields False. Even after it links a
-    ''' remittance, TratarMovimientos still runs ConciliarPagoNegativo and
+    ''' This function yields True only when a credit links exactly one remittance or a charge
+    ''' links exactly one returned receipt, which ends the chain in TratarMovimientos. Otherwise
+    ''' it yields False, and TratarMovimientos still runs ConciliarPagoNegativo and
     ''' ConciliarCobroNegativo on the same movement.
     ''' </summary>
     <Task()> Public Shared Function IdentificarRemesasMovimientos(ByVal data As DataConciliarMovimiento, ByVal services As ServiceProvider) As Boolean
@@ -977,6 +978,7 @@ Public Class CSB43Cabecera
                 data.Movimiento("IDRemesa") = arrRemesas(0)
                 data.Movimiento("IDRemesasDudosas") = DBNull.Value
                 data.Movimiento("Procesado") = True
+                Return True
             ElseIf arrRemesas.Length > 1 Then
                 data.Movimiento("IDCobro") = DBNull.Value
                 data.Movimiento("IDCobrosDudosos") = DBNull.Value
@@ -1019,6 +1021,7 @@ Public Class CSB43Cabecera
                     data.Movimiento("IDRemesa") = dtDevoluciones.Rows(0)("NRemesa")
                     data.Movimiento("IDRemesasDudosas") = DBNull.Value
                     data.Movimiento("Procesado") = True
+                    Return True
                 End If
             End If
         End If
