@@ -276,6 +276,7 @@ Public Class Cierre
             Dim PeriodosCorrectos As DataGetPeriodosEspeciales
 
             PeriodosCorrectos = ProcessServer.ExecuteTask(Of String, DataGetPeriodosEspeciales)(AddressOf GetPeriodosEspeciales, data.IDEjercicio, services)
+            If PeriodosCorrectos Is Nothing Then Return Nothing
 
             oFilter = New Filter
             oFilter.Add(New StringFilterItem("IDEjercicio", data.IDEjercicio))
@@ -311,6 +312,7 @@ Public Class Cierre
             Dim PeriodosCorrectos As DataGetPeriodosEspeciales
 
             PeriodosCorrectos = ProcessServer.ExecuteTask(Of String, DataGetPeriodosEspeciales)(AddressOf GetPeriodosEspeciales, data.IDEjercicio, services)
+            If PeriodosCorrectos Is Nothing Then Return data
 
             oFilter = New Filter
             oFilter.Add(New StringFilterItem("IDEjercicio", data.IDEjercicio))
@@ -422,10 +424,9 @@ Public Class Cierre
             odtPeriodos = New Cierre().Filter(oFilter)
 
             For Each odrPeriodo As DataRow In odtPeriodos.Rows
-                ' Every dated period already stored for the year must lie wholly inside this
-                ' row's FechaDesde to FechaHasta range. Any stored date outside that range
-                ' raises the error.
-                If odrPeriodo("FechaDesde") < dtFDesde OrElse odrPeriodo("FechaDesde") > dtFHasta OrElse odrPeriodo("FechaHasta") < dtFDesde OrElse odrPeriodo("FechaHasta") > dtFHasta Then
+                ' No other dated period stored for the year may overlap this row's
+                ' FechaDesde to FechaHasta range. Any overlap raises the error.
+                If odrPeriodo("IDMesCierre") <> Nz(data.Current("IDMesCierre"), -1) AndAlso odrPeriodo("FechaDesde") <= dtFHasta AndAlso odrPeriodo("FechaHasta") >= dtFDesde Then
                     ApplicationService.GenerateError("Compruebe las Fechas que definen el Período del Ejercicio, y las fechas de los distintos perídos de Cierre.")
                 End If
             Next
