@@ -64,9 +64,9 @@ Public Class ConciliacionBancaria
         Dim ultimaFechaConciliada As Date = Date.MinValue
         Dim prmCont As ParametroContabilidad = services.GetService(Of ParametroContabilidad)()
         Dim prefijoCtaConciliacion As String = prmCont.PrefijoCuentaConciliacionBancaria
-        ' Only the first two characters are compared. For example, account "5720001" and
-        ' prefix "572" both give "57".
-        Dim esCtaBancaria As Boolean = (Left(data.IDCContable, 2) = Left(prefijoCtaConciliacion, 2))
+        ' The account must start with the whole prefix. For example, account "5720001" starts
+        ' with prefix "572".
+        Dim esCtaBancaria As Boolean = (Length(prefijoCtaConciliacion) > 0 AndAlso Left(data.IDCContable, Len(prefijoCtaConciliacion)) = prefijoCtaConciliacion)
 
         If esCtaBancaria Then
             ' Date.MinValue here is a sentinel meaning "some entry is reconciled". It also
@@ -506,9 +506,9 @@ Public Class ConciliacionBancaria
                             Dim d As New DataTratarMovimiento(data.FechaInicio, data.FechaFin, data.ConciliacionPorFechaValor, data.IDEjercicio, data.IDCContable, movimiento)
                             Dim dtAyuda As DataTable = ProcessServer.ExecuteTask(Of DataTratarMovimiento, DataTable)(AddressOf TratarMovimiento, d, services)
 
-                            ' A non-empty result is written back to the ledger. The help row
-                            ' in d.Ayuda is saved only when the returned table is empty.
-                            If Not dtAyuda Is Nothing AndAlso dtAyuda.Rows.Count > 0 Then
+                            ' An exact match (no help row) is written back to the ledger.
+                            ' Otherwise the help row in d.Ayuda is saved.
+                            If d.Ayuda Is Nothing AndAlso Not dtAyuda Is Nothing AndAlso dtAyuda.Rows.Count > 0 Then
                                 BusinessHelper.UpdateTable(dtAyuda)
                             Else
                                 If Not d.Ayuda Is Nothing Then
