@@ -715,6 +715,15 @@ Public Class Consolidacion
                     dvValidacion.ValEjercicios.Rows.Add(newrow)
                 End If
 
+                If strMonedaB = String.Empty Then
+                    strMonedaB = dtEj.Rows(0)("MonedaB")
+                ElseIf strMonedaB <> dtEj.Rows(0)("MonedaB") Then
+                    newrow = dvValidacion.ValEjercicios.NewRow
+                    newrow("Error") = AdminData.GetMessageText([Global].ParseFormatString("Existen Ejercicios Contables con distinta Moneda B. Empresa: {0}  Ejercicio: {1}", _
+                         [Global].Quoted(CStr(row("DescEmpresaConsolidacion"))), [Global].Quoted(CStr(row("IDEjercicioConsolidacion")))))
+                    dvValidacion.ValEjercicios.Rows.Add(newrow)
+                End If
+
                 Dim J As Integer
                 ' Both branches apply the same rule: each DigitosMayor flag must equal the
                 ' reference flag.
