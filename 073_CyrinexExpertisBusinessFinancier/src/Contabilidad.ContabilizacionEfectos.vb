@@ -127,19 +127,19 @@ Public Class ContabilizacionEfectos
         Dim f As New Filter
         f.Add(New InListFilterItem("IDDocumento", docs, FilterType.Number))
         Dim descuadradosBase As Integer() = ProcessServer.ExecuteTask(Of Filter, Integer())(AddressOf ProcesoContabilizacion.ComprobarDescuadreAsiento, f, services)
-        ' The returned IDs overwrite the first entries of docs in place, and the payment query
-        ' below reads this mixed list. Array.CopyTo throws if the returned array is longer than
-        ' docs.
-        descuadradosBase.CopyTo(docs, 0)
-        Dim pagos As DataTable = New Pago().Filter(New InListFilterItem("IDPago", docs, FilterType.Number))
+        ' The returned IDs are copied into their own list, and the payment query below reads
+        ' only that list.
+        Dim idsDescuadrados() As Object = New Object(descuadradosBase.Length - 1) {}
+        descuadradosBase.CopyTo(idsDescuadrados, 0)
+        Dim pagos As DataTable = New Pago().Filter(New InListFilterItem("IDPago", idsDescuadrados, FilterType.Number))
 
         Dim dataDescuadre As New ProcesoContabilizacion.DataProvocaDescuadre(pagos, "IDPago")
 
         For Each dr As DataRow In data.ElementosDescontabilizar.Rows
             dataDescuadre.IDDescuadra = dr("IDPago")
-            ' When ProvocaDescuadre returns False, the payment goes through the unbalanced path.
+            ' When ProvocaDescuadre returns True, the payment goes through the unbalanced path.
             ' Otherwise its own remittance entries are deleted one payment at a time.
-            If Not ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataProvocaDescuadre, Boolean)(AddressOf ProcesoContabilizacion.ProvocaDescuadre, dataDescuadre, services) Then
+            If ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataProvocaDescuadre, Boolean)(AddressOf ProcesoContabilizacion.ProvocaDescuadre, dataDescuadre, services) Then
                 ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataProvocaDescuadre)(AddressOf DescontabilizarRemesaPagoDescuadrado, dataDescuadre, services)
             Else
                 ProcessServer.ExecuteTask(Of DataRow)(AddressOf DescontabilizarRemesaPagoNoDescuadrado, dr, services)
