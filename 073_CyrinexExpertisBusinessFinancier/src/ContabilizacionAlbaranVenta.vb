@@ -43,8 +43,8 @@ Public Class ContabilizacionAlbaranVenta
 
             If rows.Count > 0 Then
                 ' A closed period is a non-null MesCierre or a nonzero EjercicioCerrado. The
-                ' error is raised only when DescontaCorreccionesProcesoStocks is set.
-                If data.DescontaCorreccionesProcesoStocks Then ApplicationService.GenerateError("Existen Albaranes contabilizados en un Período y/o Ejercicio cerrado. No se pueden descontabilizar.")
+                ' error is raised in every mode.
+                ApplicationService.GenerateError("Existen Albaranes contabilizados en un Período y/o Ejercicio cerrado. No se pueden descontabilizar.")
 
             End If
 
@@ -185,12 +185,14 @@ Public Class PrcAddApuntesAlbaranVenta
                     ' DataTable.Select syntax.
                     Dim row As DataRow() = data.Asientos.Apuntes.Select([select])
                     If row.Length > 0 Then
-                        ' The document of the first ledger line is taken as the delivery note
-                        ' line for the whole entry.
-                        Dim idDocumento As Integer = row(0).Item("IDDocumento")
-                        'LineaAlbaranVenta contabilizada podemos pasarla a contabilizada = 1
-                        Dim dataLinea As New DataActualizarLineasAlbaran(idDocumento, item.IDEjercicio)
-                        ProcessServer.ExecuteTask(Of DataActualizarLineasAlbaran)(AddressOf ActualizarLineasAlbaranContabilizadas, dataLinea, services)
+                        ' The document of each ledger line is taken as a delivery note line of
+                        ' the entry.
+                        For Each apunte As DataRow In row
+                            Dim idDocumento As Integer = apunte.Item("IDDocumento")
+                            'LineaAlbaranVenta contabilizada podemos pasarla a contabilizada = 1
+                            Dim dataLinea As New DataActualizarLineasAlbaran(idDocumento, item.IDEjercicio)
+                            ProcessServer.ExecuteTask(Of DataActualizarLineasAlbaran)(AddressOf ActualizarLineasAlbaranContabilizadas, dataLinea, services)
+                        Next
 
                         Dim d As New ProcesoAddApuntes.DataEliminarAsientosGenerados(row(0).Item("IDEjercicio"), item.NAsiento, datares.Asientos)
                         ProcessServer.ExecuteTask(Of ProcesoAddApuntes.DataEliminarAsientosGenerados) _
