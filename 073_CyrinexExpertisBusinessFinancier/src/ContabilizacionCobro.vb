@@ -104,9 +104,8 @@ Public Class ContabilizacionCobro
                 ReDim pDatosCob(-1)
                 ReDim pDelete(-1)
                 Dim diar As New DiarioContable
-                ' The documents are read by IDProcess, not by the current entry, so every pair
-                ' reloads the same document set.
-                Dim oDat As DataTable = New DataEngine().Filter("vFrmCobroPagoCompDescont", New GuidFilterItem("IDProcess", data.IDProcess))
+                ' The documents are read by the current entry.
+                Dim oDat As DataTable = New DataEngine().Filter("vFrmCobroPagoCompDescont", f)
                 If Not oDat Is Nothing AndAlso oDat.Rows.Count > 0 Then
                     For Each drDat As DataRow In oDat.Rows
                         ' Rows of type "Pago" are payments, any other type is a collection. Every
@@ -133,6 +132,8 @@ Public Class ContabilizacionCobro
                     ProcessServer.ExecuteTask(Of DiarioContable.DataDeleteWhereFilter, Boolean)(AddressOf DiarioContable.DeleteWhereFilter, dw, services)
 
                     If oParamCont.ContabilidadMultiple Then
+                        Dim elEjercicio As EjercicioContableInfo = ciEjercicios.GetEntity(dr("IDEjercicio"))
+                        strIDEjercicioTributario = elEjercicio.IDEjercicioTributario
                         If Length(strIDEjercicioTributario) > 0 Then
                             fil.Clear()
                             fil.Add(New InListFilterItem("IDDocumento", pDelete))
@@ -302,7 +303,6 @@ Public Class ContabilizacionCobro
                 ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Pago.ActualizarFechaPagoDesdeCobro, New DataRowPropertyAccessor(drElements(0)), services)
             End If
 
-            drElements(0)("IdBancoPropio") = DBNull.Value
             drElements(0)("IdRemesa") = DBNull.Value
             drElements(0)("FechaContabilizacion") = DBNull.Value
 
