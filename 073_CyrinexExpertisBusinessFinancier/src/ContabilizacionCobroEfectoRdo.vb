@@ -31,7 +31,7 @@ Public Class ContabilizacionCobroEfectoRdo
     <Task()> Public Shared Sub RecuperarElementosDescontabilizar(ByVal data As DataDescontabilizacion, ByVal services As ServiceProvider)
         Dim f As New Filter
         ' Either an explicit list of receivables or a process ID is required.
-        If data.IDProcess.Equals(Guid.Empty) AndAlso data.ElementosDescontabilizar.Rows.Count = 0 Then ApplicationService.GenerateError("Debe indicar algún Cobro para Descontabilizar. Revise sus datos.")
+        If data.IDProcess.Equals(Guid.Empty) AndAlso (data.ElementosDescontabilizar Is Nothing OrElse data.ElementosDescontabilizar.Rows.Count = 0) Then ApplicationService.GenerateError("Debe indicar algún Cobro para Descontabilizar. Revise sus datos.")
 
         ' An explicit list of IDCobro takes precedence over IDProcess.
         If (Not data.ElementosDescontabilizar Is Nothing) AndAlso (data.ElementosDescontabilizar.Rows.Count > 0) Then
