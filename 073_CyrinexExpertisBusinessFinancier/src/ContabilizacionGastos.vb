@@ -57,7 +57,7 @@ Public Class ContabilizacionGastos
         ff.Add(New InListFilterItem("IDDocumento", IDDocumento))
         'Aquí miraremos si la contabilización que queremos borrar implica que el asiento quede desquadrado
         Dim lIDDescuadra() As Integer = ProcessServer.ExecuteTask(Of Filter, Integer())(AddressOf ProcesoContabilizacion.ComprobarDescuadreAsiento, ff, services)
-        ReDim IDDocumento(lIDDescuadra.Length)
+        ReDim IDDocumento(lIDDescuadra.Length - 1)
         lIDDescuadra.CopyTo(IDDocumento, 0)
         Dim dtElementosDescuadrados As DataTable
         Dim oBO As BusinessHelper = Expertis.Engine.BE.BusinessHelper.CreateBusinessObject("ObraGastoControl")
