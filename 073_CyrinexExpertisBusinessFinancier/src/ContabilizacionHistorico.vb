@@ -422,10 +422,10 @@ Friend Module ContabilizacionGeneral
                     If dtFac.Rows.Count > 0 Then
                         ' Each invoice line linked to the element is set back to not immobilised.
                         dtFac.Rows(0).Item("EstadoInmovilizado") = False
+                        BusinessHelper.UpdatePackage(New UpdatePackage(dtFac))
                     End If
                 End If
             Next
-            BusinessHelper.UpdatePackage(New UpdatePackage(dtFac))
 
         End If
 
@@ -450,7 +450,7 @@ Friend Module ContabilizacionGeneral
         Dim CounterFields As Integer
 
         If dtDestino Is Nothing Then
-            dtDestino = New DataTable
+            ContabilizacionIniCamposDT(dtDestino)
         End If
 
         If Not IsNothing(dtOrigen) AndAlso dtOrigen.Rows.Count > 0 Then
