@@ -83,8 +83,8 @@ Public Class ContabilizacionInmat
                 infoCrearApunte.IDElementoNuevo = PParams("IDElementoNuevo")
 
                 ' The exercise of the disposal replaces pIDEjercicio. If it is null,
-                ' IncNAsiento falls back to pIDEjercicio.
-                infoCrearApunte.IDEjercicio = PParams("IDEjercicioBaja")
+                ' pIDEjercicio is kept.
+                infoCrearApunte.IDEjercicio = Nz(PParams("IDEjercicioBaja"), pIDEjercicio)
                 infoCrearApunte.FechaApunte = PParams("FechaBaja")
             End If
 
@@ -93,7 +93,7 @@ Public Class ContabilizacionInmat
 
             ' Adds one entry holding the exercise in which the entries are numbered.
             ReDim Preserve pVector(UBound(pVector) + 1)
-            pVector(UBound(pVector)) = infoCrearApunte.IDEjercicio
+            pVector(UBound(pVector)) = Nz(infoCrearApunte.IDEjercicio, pIDEjercicio)
             Dim intNAsiento As Integer
             Dim Filter As Engine.Filter
             Dim drConfContable As DataTable
