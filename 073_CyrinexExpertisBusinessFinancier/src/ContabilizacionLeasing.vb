@@ -91,7 +91,7 @@ Public Class ContabilizacionLeasing
 
         Dim fil As New Filter
         fil.Add(New GuidFilterItem("IDProcess", data.IDProcess))
-        fil.Add(New BooleanFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.noContabilizado))
+        fil.Add(New BooleanFilterItem("Contabilizado", FilterOperator.NotEqual, enumContabilizado.noContabilizado))
         If CType(Nz(data.IDFactura, 0), Integer) <> 0 Then fil.Add(New NumberFilterItem("IDFactura", data.IDFactura))
         Dim dt As DataTable = New DataEngine().Filter("NegDescontabilizarPago", fil, "IDPago,IDEjercicio,IDTipoApunte,NAsiento")
 
