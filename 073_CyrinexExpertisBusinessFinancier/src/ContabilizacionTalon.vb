@@ -93,7 +93,7 @@ Public Class ContabilizacionTalon
             ' The returned integers are used below as IDPago values to load dtClientePropio.
             IDsApuntes = ProcessServer.ExecuteTask(Of Filter, Integer())(AddressOf ProcesoContabilizacion.ComprobarDescuadreAsiento, Filtro, services)
 
-            Dim IDsApunteRes(IDsApuntes.Length) As Object
+            Dim IDsApunteRes(IDsApuntes.Length - 1) As Object
             IDsApuntes.CopyTo(IDsApunteRes, 0)
 
             oPago = New Pago
@@ -194,8 +194,8 @@ Public Class ContabilizacionTalon
 
             oPago.Update(m_oUp, services)
 
-            ProcessServer.ExecuteTask(Of Boolean)(AddressOf Comunes.CommitTransaction, True, services)
         End If
+        ProcessServer.ExecuteTask(Of Boolean)(AddressOf Comunes.CommitTransaction, True, services)
 
     End Sub
 #End Region
