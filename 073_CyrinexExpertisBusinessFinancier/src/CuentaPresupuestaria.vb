@@ -376,16 +376,17 @@ Public Class CuentaPresupuestaria
                     lofiltroCentro = Nothing
                 Else
                     ' Matching here is by account only. An account with any destination row
-                    ' gets no further rows, and that includes a row added earlier in this same
-                    ' loop.
+                    ' read from the table gets no further rows; rows added earlier in this
+                    ' same loop are not counted.
                     For Each rowCuentas In dtPresupOrigen.Rows
                         dataCuentas = New DataCuentasPresupuestarias(data.IDEjercicioDestino, CStr(rowCuentas("IDCContable")), CStr(rowCuentas("IDCContable")))
                         lofiltro = BusinessProcesses.ProcessServer.ExecuteTask(Of DataCuentasPresupuestarias, Filter)(AddressOf ConstruirWhere, dataCuentas, services)
                         filterCuenta = lofiltro.Compose(New AdoFilterComposer)
-                        rowsCuentaOrigen = dtPresupDestino.Select(filterCuenta)
+                        rowsCuentaOrigen = dtPresupDestino.Select(filterCuenta, Nothing, DataViewRowState.OriginalRows)
                         If IsNothing(rowsCuentaOrigen) OrElse rowsCuentaOrigen.Length = 0 Then
                             drCuentaDestOrigen = dtPresupDestino.NewRow()
                             drCuentaDestOrigen.ItemArray = rowCuentas.ItemArray
+                            drCuentaDestOrigen("IDPresupuesto") = AdminData.GetAutoNumeric()
                             drCuentaDestOrigen("IDEjercicio") = data.IDEjercicioDestino
                             dtPresupDestino.Rows.Add(drCuentaDestOrigen)
                         End If
@@ -411,8 +412,9 @@ Public Class CuentaPresupuestaria
                     If IsNothing(rowsPresupuestos) OrElse rowsPresupuestos.Length = 0 Then
                         drNuevo = dtPresupDestino.NewRow()
                         drNuevo.ItemArray = drPresupuesto.ItemArray
-                        ' Only this branch gives copied rows a fresh IDPresupuesto. The other
-                        ' branches keep the origin row's value through ItemArray.
+                        ' This branch and the one without overwrite give copied rows a fresh
+                        ' IDPresupuesto. The overwrite branch keeps the origin row's value
+                        ' through ItemArray.
                         drNuevo("IDPresupuesto") = AdminData.GetAutoNumeric()
                         drNuevo("IDEjercicio") = data.IDEjercicioDestino
                         dtPresupDestino.Rows.Add(drNuevo)
