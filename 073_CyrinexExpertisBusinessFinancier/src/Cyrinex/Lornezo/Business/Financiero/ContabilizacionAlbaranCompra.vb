@@ -51,9 +51,8 @@ Namespace Global.Cyrinex.Expertis.Business.Financiero
                 llAlbaran = data.ElementosDescontabilizar.AsEnumerable().Where(Function(d) CBool(Not d.IsNull("MesCierre")) OrElse CBool(d("EjercicioCerrado") <> 0)).ToList()
 
                 If llAlbaran.Count > 0 Then
-                    ' Closed-period rows only stop the run in stock-correction mode. Otherwise
-                    ' they are unposted like any other row.
-                    If data.DescontaCorreccionesProcesoStocks Then ApplicationService.GenerateError("Existen Albaranes contabilizados en un Período y/o Ejercicio cerrado. No se pueden descontabilizar.")
+                    ' Closed-period rows stop the run in every mode.
+                    ApplicationService.GenerateError("Existen Albaranes contabilizados en un Período y/o Ejercicio cerrado. No se pueden descontabilizar.")
                 End If
 
                 ' Starts from the caller's status. In stock-correction mode each processed group
