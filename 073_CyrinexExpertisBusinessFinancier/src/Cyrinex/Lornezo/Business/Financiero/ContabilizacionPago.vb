@@ -251,7 +251,6 @@ Namespace Global.Cyrinex.Expertis.Business.Financiero
       If drPagos.Length > 0 Then
 
         ' Ponerlo sin contabilizar
-        If oProgressInfo.NuevaSituacion.HasValue AndAlso oProgressInfo.NuevaSituacion >= 0 Then
           drPagos(0)("Contabilizado") = enumContabilizado.NoContabilizado
 
           ' Situacion is only replaced when no cheque entry was generated for the payment.
@@ -271,7 +270,6 @@ Namespace Global.Cyrinex.Expertis.Business.Financiero
             ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Pago.ActualizarFechaParaDeclaracionFactura, New BE.DataRowPropertyAccessor(drPagos(0)), services)
             ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Cobro.ActualizarFechaCobroDesdePago, New BE.DataRowPropertyAccessor(drPagos(0)), services)
           End If
-        End If
 
       End If
       BE.BusinessHelper.UpdatePackage(New BE.UpdatePackage(drPagos(0).Table))
