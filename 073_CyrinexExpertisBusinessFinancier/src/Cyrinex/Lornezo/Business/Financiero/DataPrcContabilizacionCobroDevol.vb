@@ -23,6 +23,7 @@ Public Class DataPrcContabilizacionCobroDevol
         Me.GenerarFactura = data.GenerarFactura
         Me.TipoIVA = data.TipoIVA
         Me.IDBancoPropio = data.IDBancoPropio
+        Me.DatosDevolucion = data.DatosDevolucion
         ' The generated invoice number comes from the simulation's NDocumento.
         Me.NFacturaGenerada = data.NDocumento
     End Sub
