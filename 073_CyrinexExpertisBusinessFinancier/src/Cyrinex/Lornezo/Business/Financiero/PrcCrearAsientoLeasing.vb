@@ -194,9 +194,9 @@ Public Class PrcCrearAsientoLeasing
 
         Dim oEntityCachePlanContable As EntityInfoCache(Of PlanContableInfo) = services.GetService(Of EntityInfoCache(Of PlanContableInfo))()
         Dim planContableInfo As PlanContableInfo = oEntityCachePlanContable.GetEntity(data.Apte.IDEjercicio, data.Apte.IDCContable)
-        ' Nothing is added unless analytics is on and set to Completa, and the account's plan
-        ' entry is not already flagged Analitica.
-        If par.AnaliticaTipo <> enumGestionAnalitica.Completa OrElse planContableInfo.Analitica Then Exit Sub
+        ' Nothing is added unless analytics is on and either set to Completa or the account's
+        ' plan entry is flagged Analitica.
+        If par.AnaliticaTipo <> enumGestionAnalitica.Completa AndAlso Not planContableInfo.Analitica Then Exit Sub
 
         Dim filtro As New Filter
         ' The line's IDDocumento is matched against IDPago, so the breakdown is for this payment
