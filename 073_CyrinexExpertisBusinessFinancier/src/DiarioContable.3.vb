@@ -349,12 +349,14 @@ Partial Public Class DiarioContable
                If Not (Expe = drExtractoCuenta("IDEjercicio")) Then
                    nSaldoD = 0
                    nSaldoH = 0
+                   If Length(Expe) > 0 Then nSaldoDivisa = 0
                    Expe = drExtractoCuenta("IDEjercicio")
                    Cc = drExtractoCuenta("IDCContable")
                Else
                    If Not (Cc = drExtractoCuenta("IDCContable")) Then
                        nSaldoD = 0
                        nSaldoH = 0
+                       nSaldoDivisa = 0
                        Cc = drExtractoCuenta("IDCContable")
                    End If
                End If
