@@ -23,7 +23,7 @@ Partial Public Class DiarioContable
         If data.Filtro Is Nothing Then
             data.Filtro = New Filter
         End If
-        If data.FechaHasta.HasValue AndAlso data.FechaHasta <> Nothing Then
+        If data.FechaHasta.HasValue AndAlso data.FechaHasta.Value <> Nothing Then
             data.Filtro.Add(New DateFilterItem("FechaApunte", FilterOperator.LessThanOrEqual, data.FechaHasta))
         End If
         Return AdminData.Execute("sp_ObtenerSaldoCuenta", False, data.IDEjercicio, AdminData.ComposeFilter(data.Filtro))
