@@ -236,13 +236,13 @@ Partial Public Class DiarioContable
             Next
             ' When Fecha is given, only entries dated on or before it are summed.
             Dim Series As String = "IdEjercicio IN (" & strEjercicios & ")" & IIf(data.Fecha.Length > 0, " AND FechaApunte<='" & Replace(data.Fecha, "'", "''") & "'", "")
-            ' Rows are grouped by account and year, so an account used in several years returns
-            ' several rows.
-            Series &= " GROUP BY IDCContable, IDEjercicio"
+            ' Rows are grouped by account, so an account used in several years returns one row
+            ' holding the sum of all those years.
+            Series &= " GROUP BY IDCContable"
             ' Only SaldoA is summed here. SaldoB is not read.
-            Dim strCampos As String = "IDCContable AS Cuenta, SUM(ImpApunteA) AS SaldoA, IDEjercicio"
+            Dim strCampos As String = "IDCContable AS Cuenta, SUM(ImpApunteA) AS SaldoA"
 
-            DtDiarioLeasing = AdminData.Filter(cnEntidad, strCampos, Series, "IDCContable, IDEjercicio", False, False)
+            DtDiarioLeasing = AdminData.Filter(cnEntidad, strCampos, Series, "IDCContable", False, False)
 
             ' If no journal rows match, Nothing is returned even though Consulta has rows.
             If DtDiarioLeasing.Rows.Count > 0 Then
@@ -258,8 +258,8 @@ Partial Public Class DiarioContable
                     If DtPagoLeasing.Rows.Count = 1 Then
                         rowTipoLeasing("SaldoCartera") = IIf(IsDBNull(DtPagoLeasing.Rows(0).Item("SaldoCartera")), 0, DtPagoLeasing.Rows(0).Item("SaldoCartera"))
                         Dim drDeudaCorto() As DataRow = DtDiarioLeasing.Select("Cuenta='" & Replace(rowTipoLeasing("CCDeudaCorto") & "", "'", "''") & "'")
-                        ' Only the first matching row is used. With the order by IDCContable,
-                        ' IDEjercicio, that is the lowest year id for the account.
+                        ' Only the first matching row is used. With the grouping by IDCContable,
+                        ' that is the only row for the account.
                         If drDeudaCorto.Length > 0 Then rowTipoLeasing("DeudaCorto") = CDbl(drDeudaCorto(0).Item("SaldoA"))
                         Dim drDeudaLargo() As DataRow = DtDiarioLeasing.Select("Cuenta='" & Replace(rowTipoLeasing("CCDeudaLargo") & "", "'", "''") & "'")
                         If drDeudaLargo.Length > 0 Then rowTipoLeasing("DeudaLargo") = drDeudaLargo(0).Item("SaldoA")
