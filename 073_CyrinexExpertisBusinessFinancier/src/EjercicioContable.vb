@@ -728,7 +728,7 @@ Partial Public Class EjercicioContable : Inherits BusinessHelper
                     objCiva.SaldoSoportadoTributario = objCiva.SaldoSoportado
                     objCiva.SaldoRepercutidoTributario = objCiva.SaldoRepercutido
 
-                    data.IDEjercicio = strIDEjercicio
+                    objCiva.IDEjercicio = strIDEjercicio
                     objCiva.SaldoSoportado = dblBase
                     objCiva.SaldoRepercutido = dblCuota
                 End If
@@ -1074,7 +1074,7 @@ Partial Public Class EjercicioContable : Inherits BusinessHelper
                 If dtDC.Rows.Count > 0 Then
                     'Buscamos las fechas.
                     Dim lstProv As List(Of DataRow) = dtDC.AsEnumerable.Where(Function(x) x("IDEjercicio") = data.IDEjercicio).ToList
-                    fechaApunteProv = lstProv(0)("FechaApunte")
+                    If lstProv.Count > 0 Then fechaApunteProv = lstProv(0)("FechaApunte")
                     If PConta.ContabilidadMultiple AndAlso Length(strEjercicioTributario) > 0 Then
                         Dim lstCli As List(Of DataRow) = dtDC.AsEnumerable.Where(Function(x) x("IDEjercicio") = strEjercicioTributario).ToList
                         If lstCli.Count > 0 Then fechaApunteCli = lstCli(0)("FechaApunte")
@@ -1400,6 +1400,7 @@ Partial Public Class EjercicioContable : Inherits BusinessHelper
         ' The new ID must be free; the origin is read after this check.
         If dt.Rows.Count > 0 Then ApplicationService.GenerateError("El nuevo Ejercicio ya existe en el sistema.")
         Dim dtOrig As DataTable = bc.SelOnPrimaryKey(data.IDEjercicioOrigen)
+        If dtOrig.Rows.Count = 0 Then ApplicationService.GenerateError("El Ejercicio introducido no existe en la Base de Datos.")
         ' The copy is taken before the origin's link columns are edited further down. This keeps
         ' the origin's new IDEjercicioTributario or IDEjercicioEliminacion out of the new row,
         ' which must carry DBNull there.
