@@ -748,11 +748,10 @@ Public MustInherit Class EvaluadorBalance
             If mobjBalanceInfoRequest.ColumnaAñoAnterior Then
                 If Length(dtEjercicio.Rows(0)("IDEjercicioAnterior") & String.Empty) > 0 Then
                     mstrEjercicioAnterior = dtEjercicio.Rows(0)("IDEjercicioAnterior") & String.Empty
-                    dtEjercicio.Rows.Clear()
-                    dtEjercicio = objEjercicio.SelOnPrimaryKey(mstrEjercicioAnterior)
-                    If Not IsNothing(dtEjercicio) AndAlso dtEjercicio.Rows.Count > 0 Then
-                        mdFechaDesdeEjAnterior = dtEjercicio.Rows(0)("FechaDesde")
-                        mdFechaHastaEjAnterior = dtEjercicio.Rows(0)("FechaHasta")
+                    Dim dtEjercicioAnterior As DataTable = objEjercicio.SelOnPrimaryKey(mstrEjercicioAnterior)
+                    If Not IsNothing(dtEjercicioAnterior) AndAlso dtEjercicioAnterior.Rows.Count > 0 Then
+                        mdFechaDesdeEjAnterior = dtEjercicioAnterior.Rows(0)("FechaDesde")
+                        mdFechaHastaEjAnterior = dtEjercicioAnterior.Rows(0)("FechaHasta")
                     End If
                 Else
                     ' Requesting the previous-year column for a year without a predecessor
@@ -1644,7 +1643,7 @@ Public MustInherit Class EvaluadorBalance
                                 ' right, and the new column takes its old Posicion. E.g. Real
                                 ' at 1 moves to 2 and the percentage column gets 1.
                                 Me.IncPosicionCols(enumbpTipoColumna.Real, dFechaDesdeAñoActual, dFechaHastaAñoActual)
-                                If (mobjBalanceInfoRequest.EjercicioTributario = True) Then Me.IncPosicionCols(enumbpTipoColumna.Real, dFechaDesdeAñoActualTributario, dFechaHastaAñoActualTributario)
+                                If (mobjBalanceInfoRequest.EjercicioTributario = True) Then Me.IncPosicionCols(enumbpTipoColumna.RealConIVA, dFechaDesdeAñoActualTributario, dFechaHastaAñoActualTributario)
                                 mobjBalanceInfoResult.Columnas(intNColumna).Columna = en
                                 mobjBalanceInfoResult.Columnas(intNColumna).Posicion = Me.GetPosicionCols(enumbpTipoColumna.Real, dFechaDesdeAñoActual, dFechaHastaAñoActual) - 1
                                 mobjBalanceInfoResult.Columnas(intNColumna).FechaDesde = dFechaDesdeAñoActual
