@@ -533,13 +533,15 @@ Public Class FinancieroGeneral
         If Not aDr Is Nothing AndAlso aDr.Length > 0 Then
 
 
-            ' An amount change with the same article keeps the existing centres and only
-            ' rescales them. An article, account or works change discards the split and
-            ' rebuilds it from the current configuration.
+            ' An amount change with the same article, account and works keeps the existing
+            ' centres and only rescales them. An article, account or works change discards
+            ' the split and rebuilds it from the current configuration.
             If (ImporteModificado OrElse _
                 ImporteAModificado OrElse _
                 ImporteBModificado) AndAlso _
-                Not ArticuloModificado Then
+                Not ArticuloModificado AndAlso _
+                Not CuentaModificada AndAlso _
+                Not ObraModificada Then
 
                 ProcessServer.ExecuteTask(Of DataDocRow)(AddressOf ModificarImporteAnalitica, data, services)
             Else
