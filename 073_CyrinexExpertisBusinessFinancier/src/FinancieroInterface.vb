@@ -15,7 +15,7 @@ Public Class FinancieroInterface
                                   services As Engine.BE.BusinessProcesses.ServiceProvider) _
                                   Implements IFinanciero.ComprobarCContable
         ProcessServer.ExecuteTask(Of BusinessRuleData) _
-            (AddressOf FinancieroGeneral.FormatoCuentaContable, data, services)
+            (AddressOf FinancieroGeneral.ComprobarCContable, data, services)
     End Sub
 
     Public Sub FormatoCuentaContable(data As Cyrinex.Expertis.Engine.BE.BusinessRuleData, _
