@@ -85,10 +85,12 @@ Public Class PrcContabilizacionCobroAutoDescontado
                     Dim IDEfectoRemesa As String
                     ' IDEfectoRemesa and dFechaApunte are declared inside the loop without an
                     ' initializer, so VB keeps the previous row's value. IDEfectoRemesa is
-                    ' refreshed only when the posting date changes.
+                    ' refreshed when the posting date changes or after a generated-invoice row
+                    ' cleared it.
                     If oParamContabilidad.ContabilidadMultiple = True _
                     AndAlso dtrRemesa("Liquidado") = BusinessEnum.enumContabilizado.enFacturaGenerada Then
                         IDEfectoRemesa = String.Empty
+                        dFechaAnterior = Nothing
                     End If
 
                     Dim dFechaApunte As Date
@@ -144,6 +146,7 @@ Public Class PrcContabilizacionCobroAutoDescontado
                     'Significa que el importe del pago se queda como resto en el efecto => No necesitamos obtener pago complementario
                     If dtrRemesa("Liquidado") = BusinessEnum.enumContabilizado.enFacturaGenerada Then
                         IDEfectoRemesa = String.Empty
+                        dFechaAnterior = Nothing
                     End If
 
                     'Cuando hubiera más de un efecto en la remesa
