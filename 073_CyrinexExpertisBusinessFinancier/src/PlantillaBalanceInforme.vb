@@ -223,7 +223,7 @@ Public Class PlantillaBalanceInforme
                     ' left to right without overlap.
                     intPos1 = strLinExp.IndexOf("[", intPos2 + 1)
                     intPos2 = strLinExp.IndexOf("]", intPos1 + 1)
-                    If (intPos1 < 0) Then Exit Do
+                    If (intPos1 < 0) OrElse (intPos2 < 0) Then Exit Do
                     Dim strCCont As String = strLinExp.Substring(intPos1 + 1, intPos2 - intPos1 - 1)
                     ' Empty brackets are skipped.
                     If Length(strCCont) > 0 Then
