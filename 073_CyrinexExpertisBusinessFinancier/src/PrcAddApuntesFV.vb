@@ -212,13 +212,19 @@ Public Class PrcAddApuntesFV
                     s = data.Asientos.Apuntes.Select(si)
 
                     If s.Length > 0 Then
-                        ' Only the first line is used for the invoice id, date and exercise.
-                        ' If one entry spans several invoices, only this invoice is updated.
-                        idApunte = s(0).Item("IDDocumento")
-                        'Actualizar Factura
-                        Dim act As New DataActualizarFacturasCobros(idApunte, s(0).Item("FechaApunte"), s(0).Item("IDEjercicio"))
-                        ProcessServer.ExecuteTask(Of DataActualizarFacturasCobros) _
-                            (AddressOf PrcAddApuntesFV.ActualizarFacturasCobros, act, services)
+                        ' Each invoice in the entry is updated once, using the date and exercise
+                        ' of its first line.
+                        Dim idsTratados As New List(Of Integer)
+                        For Each r As Data.DataRow In s
+                            If Not r.IsNull("IDDocumento") AndAlso Not idsTratados.Contains(CInt(r.Item("IDDocumento"))) Then
+                                idApunte = r.Item("IDDocumento")
+                                idsTratados.Add(idApunte)
+                                'Actualizar Factura
+                                Dim act As New DataActualizarFacturasCobros(idApunte, r.Item("FechaApunte"), r.Item("IDEjercicio"))
+                                ProcessServer.ExecuteTask(Of DataActualizarFacturasCobros) _
+                                    (AddressOf PrcAddApuntesFV.ActualizarFacturasCobros, act, services)
+                            End If
+                        Next
 
                         Dim dtElimin As New ProcesoAddApuntes.DataEliminarAsientosGenerados(s(0).Item("IDEjercicio"), estado.NAsiento, resInternalAdd.Asientos)
                         ProcessServer.ExecuteTask(Of ProcesoAddApuntes.DataEliminarAsientosGenerados) _
