@@ -141,15 +141,17 @@ Public Class PrcAddApuntesRemesa
                 End If
             Else
                 ' The remittance is looked up only the first time its ID appears.
-                ' cuentaCredito keeps the last lookup's result for later receipts, including
-                ' receipts with no remittance.
+                ' Later receipts of the same remittance reuse the cached result, and receipts
+                ' with no remittance take False.
                 If Length(rwCobro.Item("IDRemesa")) > 0 AndAlso Not hsRemesas.ContainsKey(rwCobro.Item("IDRemesa")) Then
                     Dim fltRem As New Filter
                     fltRem.Add(New NumberFilterItem("IDRemesa", rwCobro.Item("IDRemesa")))
                     fltRem.Add(New NumberFilterItem("IDTipoNegociacion", enumTipoNegociacion.enumTnRemesaEmitida))
                     dtRemesa = New Business.Negocio.Remesa().Filter(fltRem)
                     cuentaCredito = dtRemesa.Rows.Count > 0
-                    hsRemesas(rwCobro.Item("IDRemesa")) = rwCobro.Item("IDRemesa")
+                    hsRemesas(rwCobro.Item("IDRemesa")) = cuentaCredito
+                Else
+                    cuentaCredito = Length(rwCobro.Item("IDRemesa")) > 0 AndAlso CBool(hsRemesas(rwCobro.Item("IDRemesa")))
                 End If
 
                 If rwCobro.Item("Contabilizado") <> enumContabilizado.Contabilizado Then
