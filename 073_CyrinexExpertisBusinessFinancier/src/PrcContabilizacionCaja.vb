@@ -34,6 +34,7 @@ Public Class PrcContabilizacionCaja
         Else
             fSimulacion.Add(New GuidFilterItem("IDProcess", data.IDProcess))
         End If
+        ' The view gives Contabilizado 1 to the movements still to post and 0 to those posted.
         fSimulacion.Add(New NumberFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.Contabilizado))
         Dim dt As DataTable = New BE.DataEngine().Filter("SimulacionContableCaja", fSimulacion, Nothing, Nothing, False, False)
         Dim parametro As ParametroContabilizacion = services.GetService(Of ParametroContabilizacion)()
@@ -57,6 +58,8 @@ Public Class PrcContabilizacionCaja
                     Dim dt2 As DataTable = New EjercicioContable().Filter(New StringFilterItem("IDEjercicioTributario", de.IDEjercicio), Nothing, Nothing)
                     If dt2.Rows.Count > 0 Then
                         IDEjercicioCobro = CStr(dt2.Rows(0)("IDEjercicio"))
+                    Else
+                        IDEjercicioCobro = String.Empty
                     End If
                 Else
                     IDEjercicioCobro = de.IDEjercicio
@@ -181,7 +184,8 @@ Public Class PrcCrearAsientoCaja
                 If Nz(e.Row("ImporteA"), 0) <> 0 Then
                     ' Uses the header's bank account taken from CuentaBP, falling back to the
                     ' template account when it is null.
-                    e.IDCContable = CStr(Nz(CType(e.AsientoCabecera, AsientoCabDatosBanco).IDCContableBanco, pPlantilla.IDCContable))
+                    e.IDCContable = CType(e.AsientoCabecera, AsientoCabDatosBanco).IDCContableBanco & String.Empty
+                    If Length(e.IDCContable) = 0 Then e.IDCContable = pPlantilla.IDCContable
                     ' Unlike CuentaVarios, the description is the template text alone, without
                     ' the header description.
                     e.DescApunte = pPlantilla.DescApunte
