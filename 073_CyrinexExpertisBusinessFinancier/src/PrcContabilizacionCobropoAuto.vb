@@ -113,16 +113,18 @@ Partial Public Class PrcAddApuntesCobroAuto
                 End If
             Else
                 ' VB locals declared in a loop without an initializer keep their value between
-                ' iterations. For a remittance already in the cache, this flag keeps the
-                ' previous row's value.
-                Dim remesaEsBanco As Boolean
+                ' iterations. For a remittance already in the cache, this flag is read from
+                ' the cache.
+                Dim remesaEsBanco As Boolean = False
                 If Length(row("IDRemesa")) > 0 AndAlso Not remesasContabilizadas.ContainsKey(row("IDRemesa")) Then
                     Dim cr As New Filter
                     cr.Add(New NumberFilterItem("IDRemesa", row("IDRemesa")))
                     cr.Add(New NumberFilterItem("IDTipoNegociacion", 1)) 'Si existe en Banco = 1 (Efectos Descontados)
                     Dim dtRemesa As DataTable = New Remesa().Filter(cr, Nothing, Nothing)
                     remesaEsBanco = (dtRemesa.Rows.Count > 0)
-                    remesasContabilizadas(row("IDRemesa")) = row("IDRemesa")
+                    remesasContabilizadas(row("IDRemesa")) = remesaEsBanco
+                ElseIf Length(row("IDRemesa")) > 0 Then
+                    remesaEsBanco = CBool(remesasContabilizadas(row("IDRemesa")))
                 End If
 
                 Dim ValidarEstadoSaldoCobro As New Comunes.DataValidarEstado(row("IDCobro"), enumDiarioTipoApunte.CobroLiquidacion)
@@ -201,6 +203,7 @@ Public Class PrcContabilizacionCobroAutoAnticipado
                 Dim fechaCancelacionAnticipoAnterior As Date : Dim fechaCancelacionAnticipo As Date
                 Dim ejercicioBancoRemesa As String
                 Dim ejercicioAnterior As String
+                Dim ejercicioContableFecha As String : Dim ejercicioTributarioFecha As String
 
                 IDRemesaAnticipo = CStr(r("IDRemesaAnticipo"))
                 If Not data.FechaCancelacion = Nothing Then fechaCancelacionAnticipo = data.FechaCancelacion
@@ -220,8 +223,12 @@ Public Class PrcContabilizacionCobroAutoAnticipado
                             End If
                         End With
                     End If
+                    ejercicioContableFecha = AplicarSerieRemesa
+                    ejercicioTributarioFecha = AplicarBancoRemesa
                     fechaCancelacionAnticipoAnterior = fechaCancelacionAnticipo
                 End If
+                AplicarSerieRemesa = ejercicioContableFecha
+                AplicarBancoRemesa = ejercicioTributarioFecha
 
                 'Miramos si es el mismo banco que hemos trabajado antes.
                 'Para el caso que es el mismo banco de antes calculamos el importe que suma el banco.
