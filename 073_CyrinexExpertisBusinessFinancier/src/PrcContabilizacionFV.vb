@@ -52,9 +52,9 @@ Public Class PrcContabilizacionFV
         Dim drSimulacionContableFV As DataRow() = dtSimulacionContableFV.Select(fltEjercicio.Compose(New AdoFilterComposer), "IDEjercicio")
         For Each drSimulacionContable As DataRow In drSimulacionContableFV
             'Cambio de ejercicio
-            If vIDEjercicio <> drSimulacionContable("IDEjercicio") Then
-                ' The tax year is read only on a change of year; without multiple ledgers it
-                ' stays empty, so no tax entry is built.
+            If vIDEjercicio <> drSimulacionContable("IDEjercicio") OrElse (pctParam.ContabilidadMultiple AndAlso Length(vIDEjercicioTributario) = 0) Then
+                ' The tax year is read on a change of year, or again after it was left empty;
+                ' without multiple ledgers it stays empty, so no tax entry is built.
                 vIDEjercicio = CStr(drSimulacionContable("IDEjercicio"))
 
                 If pctParam.ContabilidadMultiple Then
