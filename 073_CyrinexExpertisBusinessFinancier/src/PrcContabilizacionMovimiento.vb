@@ -27,7 +27,7 @@ Public Class PrcContabilizacionMovimiento
         Dim filtro As New Filter
         ' With no IDs the filter matches no rows, so nothing is posted.
         If Not data.IDMovimientos Is Nothing AndAlso data.IDMovimientos.Length > 0 Then
-            Dim arMovimientos() As Object = New Object(data.IDMovimientos.Length) {}
+            Dim arMovimientos() As Object = New Object(data.IDMovimientos.Length - 1) {}
             data.IDMovimientos.CopyTo(arMovimientos, 0)
             filtro.Add(New InListFilterItem("IDMovimiento", arMovimientos))
         Else
