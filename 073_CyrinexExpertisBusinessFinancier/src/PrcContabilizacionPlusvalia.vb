@@ -45,7 +45,7 @@ Public Class PrcContabilizacionPlusvalia
             If Documento <> oRow("IDElemento") Then
                 ReDim Preserve vectorAsientos(vectorAsientos.Length)
 
-                vectorAsientos(vectorAsientos.Length - 1) = New AsientoCab(data.IDEjercicio, Nz(dt.Rows(0)("FechaUltimaContabilizacion"), Today), BusinessEnum.enumDiarioTipoApunte.ApunteAmortizacion)
+                vectorAsientos(vectorAsientos.Length - 1) = New AsientoCab(data.IDEjercicio, Nz(oRow("FechaUltimaContabilizacion"), Today), BusinessEnum.enumDiarioTipoApunte.ApunteAmortizacion)
                 vectorAsientos(vectorAsientos.Length - 1).DescApunte = data.DescApunte
                 vectorAsientos(vectorAsientos.Length - 1).IDProcess = data.IDProcess
                 filDocumento = New Filter
