@@ -85,6 +85,8 @@ Public Class PrcContabilizacionTalon
 
         Dim bancoPropioInfos As EntityInfoCache(Of BancoPropioInfo) = services.GetService(Of EntityInfoCache(Of BancoPropioInfo))()
         Dim BancoPropio As BancoPropioInfo = bancoPropioInfos.GetEntity(data.IDBancoPropio)
+        Dim IDEjercicioLibroGrupo As String = IDEjercicioLibro
+        Dim IDEjercicioTributarioGrupo As String = IDEjercicioTributario
 
         For Each row As DataRow In dtContabilizar.Select()
             ' es necesario que se muestre el banco de cada pago 
@@ -132,6 +134,8 @@ Public Class PrcContabilizacionTalon
                 End If
             Else
                 ' The same state rules apply to the shared grouped headers.
+                IDEjercicioLibro = IDEjercicioLibroGrupo
+                IDEjercicioTributario = IDEjercicioTributarioGrupo
                 If row("GeneradoAsientoTalon") = enumContabilizado.AsientoTalonPago Then
                     IDEjercicioTributario = String.Empty
                 End If
