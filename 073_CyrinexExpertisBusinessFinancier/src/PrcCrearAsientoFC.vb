@@ -72,8 +72,9 @@ Partial Public Class PrcCrearAsientoFC
                 If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
                     ' Sorting by account puts equal accounts next to each other; the check below
                     ' skips a row whose account equals the one just posted, because the Compute
-                    ' sum already included it. ccProveedorPdtePrev is declared outside the invoice
-                    ' loop, so its value carries over from one invoice to the next.
+                    ' sum already included it. ccProveedorPdtePrev is cleared for each invoice,
+                    ' so no value carries over from one invoice to the next.
+                    ccProveedorPdtePrev = Nothing
                     Dim drs() As DataRow = dt.Select(Nothing, "CCProveedorPdte")
                     For Each dr As DataRow In drs
                         If ccProveedorPdtePrev <> Nz(dr("CCProveedorPdte"), plantilla.IDCContable) Then
@@ -109,8 +110,8 @@ Partial Public Class PrcCrearAsientoFC
                                 ProcessServer.ExecuteTask(Of DataCrearApunteEnDocumento)(AddressOf CrearAnalitica, data2, services)
                             End If
 
-                            ' Stores the raw column value, with null turned into an empty string.
-                            ccProveedorPdtePrev = dr("CCProveedorPdte") & String.Empty
+                            ' Stores the compared value, with null turned into the template account.
+                            ccProveedorPdtePrev = Nz(dr("CCProveedorPdte"), plantilla.IDCContable)
                         End If
                     Next
                 End If
@@ -144,8 +145,9 @@ Partial Public Class PrcCrearAsientoFC
 
                 Dim dt As DataTable = (New BE.DataEngine).Filter("vNegEnlaceContableMovimientosFC_Alb", filter)
                 If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
-                    ' Sorted by CContable so equal accounts are adjacent; cContablePrev persists
-                    ' across invoices in the same way as in CuentaPendiente.
+                    ' Sorted by CContable so equal accounts are adjacent; cContablePrev is cleared
+                    ' for each invoice in the same way as in CuentaPendiente.
+                    cContablePrev = Nothing
                     Dim drs() As DataRow = dt.Select(Nothing, "CContable")
                     For Each dr As DataRow In drs
                         If cContablePrev <> Nz(dr("CContable"), plantilla.IDCContable) Then
@@ -175,7 +177,7 @@ Partial Public Class PrcCrearAsientoFC
                                 ProcessServer.ExecuteTask(Of DataCrearApunteEnDocumento)(AddressOf CrearAnalitica, data2, services)
 
                             End If
-                            cContablePrev = dr("CContable") & String.Empty
+                            cContablePrev = Nz(dr("CContable"), plantilla.IDCContable)
                         End If
                     Next
                 End If
