@@ -87,6 +87,7 @@ Partial Public Class PrcCrearAsientoFV
 
         Dim cPdte As String
         For Each elem In doc.AsientoCabecera.Items
+            cPdte = Nothing
             f.Clear()
             f.Add("IDFactura", FilterOperator.Equal, elem.IDDocumento)
             f.Add("EstadoStock", FilterOperator.Equal, enumavlEstadoStock.stkEstadoVendido)
@@ -96,7 +97,7 @@ Partial Public Class PrcCrearAsientoFV
                 ' when a new account starts and each account is posted once with the total of
                 ' its rows.
                 For Each row2 As DataRow In dt.Select(Nothing, "CCClientePdte")
-                    If cPdte <> Nz(row2("CCClientePdte"), item.IDCContable) Then
+                    If cPdte Is Nothing OrElse cPdte <> row2("CCClientePdte") & String.Empty Then
 
                         ' elem is shared by every task, so the account and description are
                         ' overwritten before each entry to keep values from an earlier task or
@@ -298,9 +299,14 @@ Partial Public Class PrcCrearAsientoFV
                         BusinessProcesses.ProcessServer.ExecuteTask(Of ElementoContabilizar)(AddressOf ProcesoContabilizacion.SustituirCampoValorDescApunte, elem, services)
 
 
-                        ' The amount is this row's Coste, which CalcularCostes has already
-                        ' filled in when the stored cost was zero.
-                        ImporteCoste = Nz(row2("Coste"), 0)
+                        ' The amount is the total Coste of the rows of this account, which
+                        ' CalcularCostes has already filled in when the stored cost was zero.
+                        ' Rows with no account are posted one by one with their own Coste.
+                        If Length(row2("CContable")) > 0 Then
+                            ImporteCoste = Nz(dt.Compute("SUM(Coste)", "CContable = " & Quoted(row2("CContable"))), 0)
+                        Else
+                            ImporteCoste = Nz(row2("Coste"), 0)
+                        End If
                         vImporteAB = New ValoresAyB(ImporteCoste, monedaa.ID, monedaa.CambioA, Nz(elem.Row("CambioB"), monedaa.CambioB))
                         importeAB = BusinessProcesses.ProcessServer.ExecuteTask(Of ValoresAyB, fImporte)(AddressOf Cyrinex.Expertis.Business.Negocio.NegocioGeneral.MantenimientoValoresImporteAyB, vImporteAB, services)
 
@@ -435,6 +441,8 @@ Partial Public Class PrcCrearAsientoFV
                     BusinessProcesses.ProcessServer.ExecuteTask(Of DataCalculoTarifaComercial)(AddressOf ProcesoComercial.TarifaCosteArticulo, CalculoCoste, services)
                     If Not CalculoCoste.DatosTarifa Is Nothing Then
                         cambiosA = CalculoCoste.DatosTarifa.PrecioCosteA
+                    Else
+                        cambiosA = 0
                     End If
                     IDArticulo = CStr(row("IDArticulo"))
                 End If
@@ -924,6 +932,7 @@ Partial Public Class PrcCrearAsientoFV
                     elem.IDCContable = Nz(row("IDCContable"), item.IDCContable)
 
                     Apte = New Apunte(elem)
+                    Apte.DH = item.DH
 
                     ' On a credit note (Rectificativa), a negative amount that would be posted
                     ' on H is moved to D.
