@@ -122,6 +122,9 @@ Public Class PrcCrearAsientoPlusvalia
                     'Creamos el apunte en el documento
                     Dim DataCrearApunte As New ProcesoContabilizacion.DataCrearApunteEnDocumento(Doc, Apte)
                     ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf ProcesoContabilizacion.CrearApunteEnDocumento, DataCrearApunte, services)
+
+                    'Analitica
+                    ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf CrearAnaliticaReservaPlusvalia, DataCrearApunte, services)
                 End If
             Next
 
