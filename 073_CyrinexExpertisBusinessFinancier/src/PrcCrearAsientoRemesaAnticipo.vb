@@ -108,12 +108,12 @@ Partial Public Class PrcCrearAsientoRemesaAnticipo : Inherits Process(Of Asiento
 
                         ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf ProcesoContabilizacion.CrearApunteEnDocumento, datCrearApunte, services)
                         ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf CrearAnalitica, datCrearApunte, services)
+                        ' Zeroed after the first posted row. The
+                        ' base-minus-lines difference therefore reaches one line, the
+                        ' first posted row's. Example: BaseImponibleA 1000 and ImpLineasA 990 give 10, so
+                        ' rows of 600 and 390 post 610 and 390.
+                        oImpAnt.Importe = 0
                     End If
-                    ' Zeroed after the first row, whether or not that row was posted. The
-                    ' base-minus-lines difference therefore reaches at most one line, the
-                    ' first row's. Example: BaseImponibleA 1000 and ImpLineasA 990 give 10, so
-                    ' rows of 600 and 390 post 610 and 390.
-                    oImpAnt.Importe = 0
                 Next
                 ' Restores the remittance row. The loop pointed item.Row at each invoice row,
                 ' and CuentaIVA, CuentaIVAIntrastat and CuentaIVASinRepercutir read
@@ -138,10 +138,10 @@ Partial Public Class PrcCrearAsientoRemesaAnticipo : Inherits Process(Of Asiento
             End If
 
             Dim dFil As New Filter
-            ' Takes IDRemesa from the first header item's current row. With a single-item
-            ' remittance that item is the one CuentaCompra is iterating, so its Row is the
+            ' Takes IDRemesa from the last header item's current row. That item is the one
+            ' CuentaCompra is iterating, so its Row is the
             ' invoice row swapped in at that moment.
-            dFil.Add(New NumberFilterItem("IDRemesa", data.Doc.AsientoCabecera.Items(0).Row("IDRemesa")))
+            dFil.Add(New NumberFilterItem("IDRemesa", data.Doc.AsientoCabecera.Items(data.Doc.AsientoCabecera.Items.Count - 1).Row("IDRemesa")))
             dFil.Add(New StringFilterItem("IDCContable", data.Apte.IDCContable))
             ' A line without a work only picks distribution rows whose IDObra is null, so
             ' distributions for a work never mix into a line without one.
@@ -155,7 +155,7 @@ Partial Public Class PrcCrearAsientoRemesaAnticipo : Inherits Process(Of Asiento
 
             Dim ImporteCalculado As Double
             ' The whole difference between the line amount and the sum of the distribution
-            ' rows is added to every row below. With no rows it stays 0 and nothing is
+            ' rows is added to the first row below. With no rows it stays 0 and nothing is
             ' distributed.
             If dtAnaliticas.Rows.Count > 0 Then ImporteCalculado = data.Apte.ImporteApunteA - dtAnaliticas.Compute("SUM(ImporteA)", dFil.Compose(New AdoFilterComposer))
 
@@ -188,6 +188,7 @@ Partial Public Class PrcCrearAsientoRemesaAnticipo : Inherits Process(Of Asiento
                 Next
                 PorcentajeRepartido += oRowAna("Porcentaje")
                 IndiceAnaRepartido += 1
+                ImporteCalculado = 0
                 ' Rounding each share to two decimals can leave the total off 100, and the
                 ' last row absorbs the gap. Example: three rows of 100 on a line of 300 give
                 ' 33.33 each, 99.99 in all, so the last becomes 33.34.
