@@ -72,7 +72,7 @@ Public Class PrcCrearAsientoReparto
             End If
 
             ' Both currencies are resolved at the posting date. B is also needed later to
-            ' convert the analytic amounts.
+            ' round the analytic amounts.
             Dim oMoneda As MonedaInfo = ProcessServer.ExecuteTask(Of Date, MonedaInfo)(AddressOf Moneda.MonedaA, Doc.AsientoCabecera.FechaApunte, services)
             Dim oMonedaB As MonedaInfo = ProcessServer.ExecuteTask(Of Date, MonedaInfo)(AddressOf Moneda.MonedaB, Doc.AsientoCabecera.FechaApunte, services)
 
@@ -118,7 +118,7 @@ Public Class PrcCrearAsientoReparto
                 If Not oParametroAnalitica Is Nothing AndAlso Not dtAsientoPredefinido Is Nothing AndAlso dtAsientoPredefinido.Rows.Count > 0 Then
 
                     'Obtenemos las lineas de SAP que se utiilizan con la cuenta del asiento
-                    Dim lstDtAna = (From c In dtAsientoPredefinido Where c("IDLinea") = oDataRow("IDLinea")).ToList
+                    Dim lstDtAna = (From c In dtAsientoPredefinido Where Length(oDataRow("IDLinea")) > 0 AndAlso c("IDLinea") = oDataRow("IDLinea")).ToList
                     If lstDtAna.Count > 0 Then
 
                         Dim bConImporte As Boolean
@@ -144,7 +144,7 @@ Public Class PrcCrearAsientoReparto
                                 ' source amount. ImporteB is Importe times CambioB, rounded.
                                 ' Example: 100 × 0.5 with 2 decimals gives 50.00.
                                 dtAnalitica("ImporteA") = dr("Importe")
-                                dtAnalitica("ImporteB") = xRound(CType(CType(dr("Importe"), Double) * oMonedaB.CambioB, Double), oMonedaB.NDecimalesImporte)
+                                dtAnalitica("ImporteB") = xRound(CType(CType(dr("Importe"), Double) * oMoneda.CambioB, Double), oMonedaB.NDecimalesImporte)
 
                                 ' A copy of the values is added; the row from NewRow itself is
                                 ' never attached.
