@@ -305,22 +305,27 @@ Partial Public Class PresupuestoAnaliticoCont
 
                         drNew("TipoPresupuesto") = enumTipoPresup.PlanContable
 
-                        ' Assigning to Integer rounds to a whole number with banker's
-                        ' rounding: 1001 at 50% gives 500.5, stored as 500.
-                        Dim ImporteDistribuido As Integer = data.Importe * (drPlanCont("Porcentaje") / 100)
+                        ' The share keeps its fractional part: 1001 at 50% gives 500.5.
+                        Dim ImporteDistribuido As Double = data.Importe * (drPlanCont("Porcentaje") / 100)
                         ' Month columns times cost-centre rows. Dividing by the row count
                         ' below gives back the column count, so each month gets
                         ' ImporteDistribuido / columns. With 12 columns, 4 centres and 600,
                         ' each month gets 50.
-                        Dim ImportePorColumna As Integer = (.Columns.Count - (.Columns("Presupuesto").Ordinal + 1)) * dsPlanContableAnalit.Rows.Count
+                        Dim NumMeses As Integer = 0
+                        For j As Integer = .Columns("Presupuesto").Ordinal + 1 To .Columns.Count - 1
+                            If IsNumeric(.Columns(j).ColumnName) Then NumMeses += 1
+                        Next
+                        Dim ImportePorColumna As Integer = NumMeses * dsPlanContableAnalit.Rows.Count
 
                         For j As Integer = .Columns("Presupuesto").Ordinal + 1 To .Columns.Count - 1
-                            ' Zero only when no columns follow Presupuesto; every month then
+                            ' Zero only when there are no month columns; every month then
                             ' gets 0.
-                            If ImportePorColumna <> 0 Then
-                                drNew(.Columns(j).ColumnName) = xRound((ImporteDistribuido / (ImportePorColumna / dsPlanContableAnalit.Rows.Count)), oMonedaAInfo.NDecimalesImporte)
-                            Else
-                                drNew(.Columns(j).ColumnName) = 0
+                            If IsNumeric(.Columns(j).ColumnName) Then
+                                If ImportePorColumna <> 0 Then
+                                    drNew(.Columns(j).ColumnName) = xRound((ImporteDistribuido / (ImportePorColumna / dsPlanContableAnalit.Rows.Count)), oMonedaAInfo.NDecimalesImporte)
+                                Else
+                                    drNew(.Columns(j).ColumnName) = 0
+                                End If
                             End If
                         Next
 
