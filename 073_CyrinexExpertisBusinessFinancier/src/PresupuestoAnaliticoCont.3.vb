@@ -98,7 +98,7 @@ Partial Public Class PresupuestoAnaliticoCont
             'End C. Contable Hasta
 
             'Begin Agrupacion Desde
-            If data.IDAgrupacionDesde <> 0 Then
+            If Length(data.IDAgrupacionDesde) > 0 Then
                 Dr = .NewRow
                 Dr("Criterio") = "Agrupación Desde:"
                 Dr("Valor") = data.IDAgrupacionDesde
@@ -114,7 +114,7 @@ Partial Public Class PresupuestoAnaliticoCont
             'End Agrupacion Desde
 
             'Begin Agrupacion Hasta
-            If data.IDAgrupacionHasta <> 0 Then
+            If Length(data.IDAgrupacionHasta) > 0 Then
                 Dr = .NewRow
                 Dr("Criterio") = "Agrupación Hasta:"
                 Dr("Valor") = data.IDAgrupacionHasta
