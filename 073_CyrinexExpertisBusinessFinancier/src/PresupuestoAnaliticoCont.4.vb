@@ -138,6 +138,7 @@ Partial Public Class PresupuestoAnaliticoCont
             Dim Periodo As String
             Dim TipoPresup As enumTipoPresup
             For Each Row In data.Presupuestos.Rows
+                Aux = Nothing
                 '55645
                 TipoPresup = CType(Nz(Row("TipoPresup"), enumTipoPresup.PresupSinAgrupacion), enumTipoPresup)
                 Select Case TipoPresup
