@@ -169,6 +169,7 @@ Partial Public Class PresupuestoAnaliticoCont
                 If lExiste02 <> 0 Then      ' revision 23-12-2011
                     'El concepto existe en el result del informe
                     bNoAgregamos = False
+                    drDatosInforme = dvConsultaPresupuesto(0).Row
                 Else
                     bNoAgregamos = True
                     drDatosInforme = data.DatosInforme.NewRow
@@ -221,7 +222,7 @@ Partial Public Class PresupuestoAnaliticoCont
 
 
                     Dim lExiste03 As Integer = IIf(IsNothing(dvSaldos) OrElse dvSaldos.Count = 0, 1, 0)
-                    If lExiste03 <> 0 Then bTieneSaldo = True
+                    bTieneSaldo = (lExiste03 <> 0)
                     strIDCentroCoste = dr("IDCentroCoste") & String.Empty
                 Else
                     ' When grouping by cost center, the balance is always fetched for the row's
