@@ -241,7 +241,7 @@ Partial Public Class PresupuestoAnaliticoCont
                     'CÓDIGO TOTALMENTE ADAPTADO A PRESUPUESTOS. NO ESTABA ADAPTADO A BUDGETS. 
                     'Los calculos aquí necesarios para cada cuenta o cuenta/centroAnalitica están en la funcion del servidor 'ActualizarAcumulados'
                     If strCContableImputacion <> dr("IDCContable") OrElse _
-                        (objParametroAnalitica.AplicarAnalitica AndAlso data.AgruparPorCCoste AndAlso _
+                        (objParametroAnalitica.AplicarAnalitica AndAlso _
                          strCCosteAnalitica <> dr("IDCentroCoste")) Then
                         dblSaldo = 0
                     End If
@@ -261,7 +261,7 @@ Partial Public Class PresupuestoAnaliticoCont
                     Next
 
                     strCContableImputacion = dr("IDCContable")
-                    If objParametroAnalitica.AplicarAnalitica AndAlso data.AgruparPorCCoste Then
+                    If objParametroAnalitica.AplicarAnalitica Then
                         strCCosteAnalitica = dr("IDCentroCoste")
                     End If
 
