@@ -145,7 +145,7 @@ Partial Public Class PresupuestoAnaliticoCont
                         drInforme("DescCContable") = PlanContInfo.DescCContable
                     End If
 
-                    drInforme("IDCentroCoste") = String.Empty
+                    drInforme("IDCentroCoste") = DBNull.Value
                     drInforme("DescCentroCoste") = String.Empty
                     drInforme("TipoPresup") = data.TipoPresupuesto
 
@@ -192,7 +192,11 @@ Partial Public Class PresupuestoAnaliticoCont
                     ' The year-to-date value continues from what the line already holds. For
                     ' example, balances of 100, 50 and 20 for periods 1 to 3, with IDPeriodo
                     ' 3, end at Saldo1 = 20 and SaldoAcum1 = 170.
-                    importeAcum1 = Nz(dvInforme(0)(NombreSaldoAcum), 0) + Nz(dr("SaldoA"), 0)
+                    If data.IDPeriodo >= 0 Then
+                        importeAcum1 = Nz(dvInforme(0)(NombreSaldoAcum), 0) + Nz(dr("SaldoA"), 0)
+                    Else
+                        importeAcum1 += Nz(dr("SaldoA"), 0)
+                    End If
                     dvInforme(0)(NombreSaldoAcum) = importeAcum1
                     dvInforme(0)(NombreDiferencia) = Nz(dvInforme(0)(NombreSaldo), 0) - Nz(dvInforme(0)(NombrePresup), 0)
                     dvInforme(0)(NombreDifAcum) = Nz(dvInforme(0)(NombreSaldoAcum), 0) - Nz(dvInforme(0)(NombrePresupAcum), 0)
