@@ -45,7 +45,7 @@ Partial Public Class PresupuestoAnaliticoCont
         Dim tp As enumTipoPresup = ProcessServer.ExecuteTask(Of DataGetPresupuestosReports, enumTipoPresup) _
          (AddressOf GetTipoPresupuesto, data, services) 'obtenemos tipo de presup
         ' Clone copies only the columns, so dt starts with no rows.
-        Dim dt As DataTable = data.DatosInforme.Clone
+        Dim dt As DataTable = If(IsNothing(data.DatosInforme), New DataTable, data.DatosInforme.Clone)
         Dim bXCentroCoste As Boolean = Not data.AgruparPorCCoste
 
         ' obtenemos cache moneda
@@ -71,7 +71,7 @@ Partial Public Class PresupuestoAnaliticoCont
             Dim oPlanCtaInfo As PlanContableInfo
 
             ' presupuesto contable
-            strOrden = If(data.AgruparPorCCoste, "IDCentroCoste", "IDCContable")
+            strOrden = If(data.AgruparPorCCoste, "IDCentroCoste, IDCContable", "IDCContable")
             Fc.Clear()
             Fc.Add(New NumberFilterItem("TipoPresup", 0))
             ' Rows must reach the loop sorted so that rows with the same key sit next to each
@@ -139,7 +139,7 @@ Partial Public Class PresupuestoAnaliticoCont
 
             ' presupuesto comercial
             If Not IsNothing(dvTmp) Then dvTmp.Dispose()
-            strOrden = If(data.AgruparPorCCoste, "IDCentroCoste", "IDAgrupacion")
+            strOrden = If(data.AgruparPorCCoste, "IDCentroCoste, IDAgrupacion", "IDAgrupacion")
             Fc.Clear()
             Fc.Add(New NumberFilterItem("TipoPresup", 2))
             Dim dvTmp2 As DataView = New DataView(data.DatosInforme, Fc.Compose(New AdoFilterComposer), strOrden, DataViewRowState.CurrentRows)
