@@ -187,10 +187,10 @@ Partial Public Class PresupuestoAnaliticoCont
             f.Add(New NumberFilterItem("IDPeriodo", FilterOperator.LessThanOrEqual, data.MesHasta))
         End If
         If Length(data.IDCentroCosteDesde) > 0 Then
-            f.Add(New StringFilterItem("IDCentroCoste", data.IDCentroCosteDesde))
+            f.Add(New StringFilterItem("IDCentroCoste", FilterOperator.GreaterThanOrEqual, data.IDCentroCosteDesde))
         End If
         If Length(data.IDCentroCosteHasta) > 0 Then
-            f.Add(New StringFilterItem("IDCentroCoste", data.IDCentroCosteHasta))
+            f.Add(New StringFilterItem("IDCentroCoste", FilterOperator.LessThanOrEqual, data.IDCentroCosteHasta))
         End If
         If Length(data.IDCentroGestionDesde) > 0 Then
             f.Add(New StringFilterItem("IDCentroCoste", data.IDCentroGestionDesde))
