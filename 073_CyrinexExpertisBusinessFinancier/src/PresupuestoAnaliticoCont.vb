@@ -251,7 +251,7 @@ Partial Public Class PresupuestoAnaliticoCont
                 intMes = CInt(Nz(data.Current.Item("MesAAnular"), -1))
             Case "MesAAnular"
                 dImporteAImputar = CDbl(Nz(data.Current.Item("Presupuesto"), 0))
-                intMes = CInt(data.Value)
+                If Length(data.Value) > 0 Then intMes = CInt(data.Value) Else intMes = -1
             Case "DescMesAAnular"
                 dImporteAImputar = CDbl(Nz(data.Current.Item("Presupuesto"), 0))
                 intMes = CInt(Nz(data.Current.Item("MesAAnular"), -1))
@@ -292,13 +292,14 @@ Partial Public Class PresupuestoAnaliticoCont
                     If drCierre("IDMesCierre") <> intMes Then
                         data.Current.Item(drCierre("IDMesCierre").ToString) = xRound(dImportePeriodo, monedaA.NDecimalesImporte)
                         dSumaImportes = dSumaImportes + data.Current.Item(drCierre("IDMesCierre").ToString)
+                        sMesAImputar = drCierre("IDMesCierre").ToString
                     Else
                         data.Current.Item(drCierre("IDMesCierre").ToString) = 0
                     End If
-                    sMesAImputar = drCierre("IDMesCierre").ToString
                 End If
             Next
-            ' The rounding difference goes to the last closing period found in the row. For
+            ' The rounding difference goes to the last closing period found in the row that is
+            ' not the skipped month. For
             ' example, 1000 over 12 periods at 2 decimals is 83.33 each, which sums to 999.96,
             ' so 0.04 is added to the last one. With one month skipped, 11 × 90.91 = 1000.01,
             ' so 0.01 is taken off.
