@@ -46,12 +46,19 @@ Public Class PrcContabilizacionGasto
         Dim dts As DataTable
         Dim fCriterio As New Filter
         fCriterio.Add(New GuidFilterItem("IDProcess", data.IDProcess))
-        ' Only rows of this process that are not yet posted are picked up.
-        fCriterio.Add(New NumberFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.NoContabilizado))
-        dts = New DataEngine().Filter("SimulacionContableGasto", fCriterio)
-
         'Me indica si tengo o no que contabilizar el apunte de iva
         Dim parametro As ParametroContabilizacion = services.GetService(Of ParametroContabilizacion)()
+        ' Only rows of this process that are not yet posted in every year are picked up.
+        If parametro.ContabilidadMultiple Then
+            Dim fEstado As New Filter(FilterUnionOperator.Or)
+            fEstado.Add(New NumberFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.NoContabilizado))
+            fEstado.Add(New NumberFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.ContabilizadoCB))
+            fEstado.Add(New NumberFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.ContabilizadoCBX))
+            fCriterio.Add(fEstado)
+        Else
+            fCriterio.Add(New NumberFilterItem("Contabilizado", FilterOperator.Equal, enumContabilizado.NoContabilizado))
+        End If
+        dts = New DataEngine().Filter("SimulacionContableGasto", fCriterio)
         Dim oDocumentosAsientoContable() As AsientoCabGasto = {}
         Dim oDocumentosAsientoContableTmp() As AsientoCabGasto = {}
 
@@ -93,10 +100,11 @@ Public Class PrcContabilizacionGasto
             End If
         End If
 
-        ' This sums every fetched row and is used as the grouped bank amount. For example,
-        ' rows of 100 and 50.25 give 150.25. An empty table yields DBNull, which Nz turns into
-        ' 0.
-        Dim Total As Double = Nz(dts.Compute("SUM(ImporteA)", Nothing), 0)
+        ' This sums the rows each year still has to post and is used as the grouped bank
+        ' amount. For example, rows of 100 and 50.25 give 150.25. An empty table yields DBNull,
+        ' which Nz turns into 0.
+        Dim Total As Double = Nz(dts.Compute("SUM(ImporteA)", "Contabilizado <> " & enumContabilizado.ContabilizadoCB), 0)
+        Dim TotalTributario As Double = Nz(dts.Compute("SUM(ImporteA)", "Contabilizado <> " & enumContabilizado.ContabilizadoCBX), 0)
         Dim myAssignRows() As DataRow
         myAssignRows = dts.Select()
 
@@ -156,7 +164,7 @@ Public Class PrcContabilizacionGasto
                     oDocumentosAsientoContableTmp(oDocumentosAsientoContableTmp.Length - 1).DescApunte = data.DescApunte
                     oDocumentosAsientoContableTmp(oDocumentosAsientoContableTmp.Length - 1).IDCContableBanco = IDCContableBanco
                     If data.AgruparBanco Then
-                        oDocumentosAsientoContableTmp(oDocumentosAsientoContableTmp.Length - 1).ImporteTotal = Total
+                        oDocumentosAsientoContableTmp(oDocumentosAsientoContableTmp.Length - 1).ImporteTotal = TotalTributario
                     End If
                     oDocumentosAsientoContableTmp(oDocumentosAsientoContableTmp.Length - 1).Add(oEPT)
                 End If
