@@ -317,8 +317,13 @@ Partial Public Class ProcesoContabilizacion
 
       End If
 
-      ' The side that may have been flipped is written back to the Apte. The analytic split
-      ' reads Apte.DH later to choose the sign of each cost-centre line.
+      ' The side that may have been flipped is written back to the Apte, and its amounts change
+      ' sign along with it. The analytic split reads Apte.DH later to choose the sign of each
+      ' cost-centre line.
+      If data.Apte.DH <> CStr(rwApunte("DH")) Then
+        data.Apte.ImporteApunteA = -data.Apte.ImporteApunteA
+        data.Apte.ImporteApunteB = -data.Apte.ImporteApunteB
+      End If
       data.Apte.DH = CStr(rwApunte("DH"))
 
       If TypeOf data.Doc.AsientoCabecera Is AsientoCabDatosBanco Then
@@ -586,6 +591,7 @@ Partial Public Class ProcesoContabilizacion
           sValor = String.Empty
         End If
         item.DescApunte = item.DescApunte.Substring(0, IniCampo) & sValor & item.DescApunte.Substring(FinCampo + 1, item.DescApunte.Length - FinCampo - 1)
+        IniCampo = IniCampo + sValor.Length - 1
       End If
 
       If IniCampo = Len(item.DescApunte) - 1 OrElse Len(item.DescApunte) < IniCampo + 1 Then
@@ -703,7 +709,7 @@ Partial Public Class ProcesoContabilizacion
         ImpHaberA = ImpHaberA + CDec(dr("ImpHaberA"))
         nAsiento = dr("NAsiento")
         ' IDDocumento must convert to an integer when it is reported.
-        idDocumento = dr("IDDocumento")
+        idDocumento = Nz(dr("IDDocumento"), 0)
 
       Next
 
