@@ -140,9 +140,9 @@ Public Class ProcesoContabilizacionCobroDevol
                 End If
                 ' Commission and maturity totals cover every row with this return date, not only
                 ' the adjacent ones.
-                Dim ImporteComision As Double = dtCobrosDevol.Compute("SUM(ComisionA)", f.Compose(New AdoFilterComposer))
+                Dim ImporteComision As Double = Nz(dtCobrosDevol.Compute("SUM(ComisionA)", f.Compose(New AdoFilterComposer)), 0)
 
-                Dim ImporteVencimiento As Double = dtCobrosDevol.Compute("SUM(ImpVencimientoA)", f.Compose(New AdoFilterComposer))
+                Dim ImporteVencimiento As Double = Nz(dtCobrosDevol.Compute("SUM(ImpVencimientoA)", f.Compose(New AdoFilterComposer)), 0)
 
                 If Length(IDEjercicio) > 0 Then
                     ReDim Preserve aCabAsientosImpVencimiento(aCabAsientosImpVencimiento.Length)
