@@ -276,11 +276,12 @@ Public Class RegularizacionExistencias
             fCierre.Add(New StringFilterItem("IDEjercicio", data.IDEjercicio))
             fCierre.Add(New NumberFilterItem("IDMesCierre", data.Periodo))
             dtCierre = New Cierre().Filter(fCierre, Nothing, Nothing)
-            ' When no closing exists for this fiscal year and month, dFechaHasta keeps Date's
-            ' default value. The calculation then only sums movements dated on that value, and
-            ' the balance query ends at that date.
+            ' When no closing exists for this fiscal year and month, an error is raised and
+            ' nothing is calculated.
             If Not IsNothing(dtCierre) AndAlso dtCierre.Rows.Count > 0 Then
                 dFechaHasta = dtCierre.Rows(0)("FechaHasta")
+            Else
+                ApplicationService.GenerateError("No existe Cierre para el Ejercicio Contable y Periodo indicados.")
             End If
 
             ParamGeneral = services.GetService(Of ParametroGeneral)()
