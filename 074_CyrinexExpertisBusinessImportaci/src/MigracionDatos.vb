@@ -457,7 +457,7 @@ Public Class MigracionDatos
                     If data.drDestino.Table.Columns.Contains(campo) Then
                         ' Only columns still empty after the source copy get the default, so
                         ' source values always win. Guid and Image fields are never filled here.
-                        If Length(data.drDestino.Item(campo)) = 0 Then
+                        If Length(data.drDestino.Item(campo)) = 0 AndAlso Not row.IsNull("ValorPred") Then
                             Select Case CType(row("TipoCampo"), enumTipoCampo)
                                 Case enumTipoCampo.TipoBit
                                     data.drDestino.Item(campo) = CBool(row("ValorPred"))
@@ -575,12 +575,12 @@ Public Class MigracionDatos
 
                     ' The value goes through the entity's business rule with the parent record as
                     ' context. The row the rule returns replaces drDestino. If the rule throws,
-                    ' the exception is swallowed, drDestino stays as it was and the value is not
-                    ' written.
+                    ' the exception is passed on to the caller.
                     If CBool(drPlantilla("AplicarBR")) Then
                         Try
                             data.drDestino = data.Entity.ApplyBusinessRule(campo, valor, data.drDestino, oBO)
                         Catch ex As Exception
+                            Throw
                         End Try
                     Else
                         ' Length is used as a Boolean. Values that failed the type checks are
@@ -1020,7 +1020,7 @@ Public Class MigracionDatos
                     ' Rows whose value equals the template default are skipped, so a shared
                     ' default is never reported as a duplicate. Under Option Compare Text this
                     ' comparison ignores case.
-                    Dim ListaTemp As List(Of DataRow) = (From c As DataRow In info.ConfigDatos.dtDatos Where c(drValidar("Campo")) <> drValidar("ValorPred") Select (c)).ToList()
+                    Dim ListaTemp As List(Of DataRow) = (From c As DataRow In info.ConfigDatos.dtDatos Where Not c.IsNull(drValidar("Campo")) AndAlso (drValidar.IsNull("ValorPred") OrElse c(drValidar("Campo")) <> drValidar("ValorPred")) Select (c)).ToList()
                     If Not ListaTemp Is Nothing AndAlso ListaTemp.Count > 0 Then
                         For Each drtemp As DataRow In ListaTemp
 
@@ -1040,9 +1040,9 @@ Public Class MigracionDatos
                             f.Add(CStr(drValidar("Campo")), drtemp(drValidar("Campo")))
                             Dim dtExiste As DataTable = BO.Filter(f, , "COUNT(*)")
                             ' In update mode the record being updated already holds its own value,
-                            ' so a count of 1 is expected. Example: update mode, count 1 passes
-                            ' and count 2 fails; new-data mode, any count above 0 fails.
-                            If dtExiste.Rows.Count > 0 AndAlso dtExiste.Rows(0)(0) <> cnVlReg Then
+                            ' so a count of up to 1 is accepted. Example: update mode, count 0 or 1
+                            ' passes and count 2 fails; new-data mode, any count above 0 fails.
+                            If dtExiste.Rows.Count > 0 AndAlso dtExiste.Rows(0)(0) > cnVlReg Then
                                 'Si existe está repetido
                                 info.ConfigDatos.blnErrores = True
                                 drtemp(drValidar("Campo") & cnIDColumnsEstado) = 1
@@ -1355,6 +1355,11 @@ Public Class MigracionDatos
                     Next
                 End If
 
+            Else
+                For Each rData As DataRow In dt.Rows
+                    rData("NoMigrado") = True
+                Next
+                info.blnRegistrosNoMigrados = True
             End If
         End If
 
