@@ -639,7 +639,7 @@ Public Class MntoOT
             Dim DtMoneda As MonedaInfo
             Dim DatosMoneda As New Moneda.DatosObtenerMoneda
             DatosMoneda.IDMoneda = IDMoneda
-            DatosMoneda.Fecha = dr("FechaSolicitud")
+            DatosMoneda.Fecha = Nz(dr("FechaSolicitud"), Today.Date)
             DtMoneda = ProcessServer.ExecuteTask(Of Moneda.DatosObtenerMoneda, MonedaInfo)(AddressOf Moneda.ObtenerMoneda, DatosMoneda, services)
             ' An unknown currency leaves both rates at 0.
             If Not DtMoneda Is Nothing Then
@@ -843,7 +843,8 @@ Public Class MntoOT
                 Dim drOT As DataRow = ProcessServer.ExecuteTask(Of DatosOTSCabecera, DataRow)(AddressOf OTsCabecera, Aux, services)
                 dtOT.Rows.Add(drOT)
 
-                If Not Aux.DtCounter Is Nothing Then
+                If Not Aux.DtCounter Is Nothing AndAlso Not Aux.DtCounter Is dtCounter Then
+                    If dtCounter Is Nothing Then dtCounter = Aux.DtCounter.Clone
                     Dim rwCounter As DataRow
                     For Each rwCounter In Aux.DtCounter.Select
                         dtCounter.ImportRow(rwCounter)
