@@ -566,7 +566,7 @@ Public Class MntoOTGeneraPreventivo
         Dim fi As Filter
         fi = New Filter
         fi.Add(New StringFilterItem("IDContadorPrev", data.Contador))
-        fi.Add(New DateFilterItem("Fecha", FilterOperator.GreaterThanOrEqual, data.Desde))
+        fi.Add(New DateFilterItem("Fecha", FilterOperator.GreaterThan, data.Desde))
         tbHist = New PreventivoContadorHist().Filter(fi, "Fecha")
 
         If Not tbHist Is Nothing AndAlso tbHist.Rows.Count > 0 Then
@@ -586,7 +586,7 @@ Public Class MntoOTGeneraPreventivo
                 End If
             Next
         Else
-            ' Si no hay datos de contadores posteriores o iguales a la fecha pasada, 
+            ' Si no hay datos de contadores posteriores a la fecha pasada, 
             ' -> estos al final de la planificación
             curFechaSiguiente = CDate("1/1/5000")
         End If
@@ -621,14 +621,14 @@ Public Class MntoOTGeneraPreventivo
 
         ' Es menor que el mínimo -> Utilizar el mínimo
         If data.DiasMin > DateDiff(DateInterval.Day, data.Desde, curAux) Then
-            ' Formatting to a day-only string drops any time of day from the result.
-            curFechaSiguiente = Format(DateAdd(DateInterval.Day, CDbl(data.DiasMin), data.Desde), "dd/MM/yyyy")
+            ' Taking only the date part drops any time of day from the result.
+            curFechaSiguiente = DateAdd(DateInterval.Day, CDbl(data.DiasMin), data.Desde).Date
         ElseIf data.DiasMax > 0 And data.DiasMax < DateDiff(DateInterval.Day, data.Desde, curAux) Then
             ' Es mayor que el máximo -> Utilizar el máximo
-            curFechaSiguiente = Format(DateAdd(DateInterval.Day, CDbl(data.DiasMax), data.Desde), "dd/MM/yyyy")
+            curFechaSiguiente = DateAdd(DateInterval.Day, CDbl(data.DiasMax), data.Desde).Date
         Else
             ' Utilizar la fecha calculada
-            curFechaSiguiente = Format(curAux, "dd/MM/yyyy")
+            curFechaSiguiente = curAux.Date
         End If
 
         Return curFechaSiguiente
