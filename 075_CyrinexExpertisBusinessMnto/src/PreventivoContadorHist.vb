@@ -486,7 +486,7 @@ Public Class PreventivoContadorHist
                     '
                     ' Almanecer en un datatable los valores de los que vamos a recuperar los cambios
                     '
-                    dt = New BE.DataEngine().Filter("vCTLContMedidaAlbaranes", filLineaAlbaranMarcas)
+                    dt = New BE.DataEngine().Filter("vCTLContMedidaAlbaranes", fil)
                 End If
             End If
         Else
@@ -502,6 +502,8 @@ Public Class PreventivoContadorHist
             For Each dr As DataRow In dt.Select("", "IDContadorPrev")
                 Hecho = False
                 bRetorno = False
+                sIDLineaAlbaran = 0
+                sIDLineaAlbaranRetorno = 0
                 FechaPosterior = Date.Today
                 filContadorHist = New Filter
                 filContadorHist.Add("IDContadorPrev", FilterOperator.Equal, dr.Item("IDContadorPrev"))
@@ -606,6 +608,25 @@ Public Class PreventivoContadorHist
                     drContHist.Item("IDOperario") = data.IDOperario
 
                     If data.ActualizaAlbaran Then
+                        If Not dtLecturaMarcas Is Nothing AndAlso dtLecturaMarcas.Rows.Count > 0 Then
+                            If AreEquals(dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran"), strTipoAlbaranRetorno) Then
+                                drLinea = dtLecturaMarcas.DefaultView
+                                drLinea.RowFilter = strFiltro & " and  IDLineaAlbaranDeposito=" & Nz(dr.Item("IDLineaAlbaranDeposito"), 0)
+                            Else
+                                drLinea = dtLecturaMarcas.DefaultView
+                                drLinea.RowFilter = strFiltro & " and  IDLineaAlbaran=" & Nz(dr.Item("IDLineaAlbaran"), 0)
+                            End If
+                            If drLinea.Count > 0 Then
+                                FechaPosterior = CType(drLinea(0).Row.Item("CantidadMarcaFecha2"), Date)
+                                If dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran") = strTipoAlbaranRetorno Then
+                                    bRetorno = True
+                                    sIDLineaAlbaranRetorno = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
+                                    sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaranDeposito"))
+                                Else
+                                    sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
+                                End If
+                            End If
+                        End If
                         drContHist.Item("IDLineaAlbaran") = sIDLineaAlbaran
                         If bRetorno Then
                             drContHist.Item("IDLineaAlbaranRetorno") = sIDLineaAlbaranRetorno
