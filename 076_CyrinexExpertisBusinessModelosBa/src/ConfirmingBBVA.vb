@@ -454,7 +454,7 @@ Public Class ConfirmingBBVA
             ' When SufijoRemesas is null, three spaces are used, which keeps the suffix field of
             ' every record at 3 characters.
             EstDatosBanco.Sufijo = Nz(drBancoPropio!SufijoRemesas, Space(3))
-            EstDatosBanco.CodigoIBAN = drBancoPropio!CodigoIBAN
+            EstDatosBanco.CodigoIBAN = Nz(drBancoPropio!CodigoIBAN, String.Empty)
             ' Concatenating with String.Empty turns a null SWIFT into an empty string, which
             ' FormatearNumeros turns into 11 zeros.
             EstDatosBanco.SWIFT = FormatearNumeros(CStr(drBancoPropio!SWIFT & String.Empty), cnLONG_NFACTURA)
