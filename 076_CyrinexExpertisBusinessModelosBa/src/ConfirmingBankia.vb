@@ -135,7 +135,7 @@ Public Class ConfirmingBankia
         'Posiciones 32 - 71
         strLINEA &= ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(EmpresaDatos.NombreEmpresa, cnLONG_NOMEMPRESA, True, False), services)
 
-        strLINEA &= Space(5)
+        strLINEA &= Space(1)
 
         dr = dtBanco.NewRow
         dr("Linea") = strLINEA
@@ -478,7 +478,7 @@ Public Class ConfirmingBankia
         NumRegTR = 0
 
         ' Distinct yields one block per foreign currency, however many payments share it.
-        Dim listaDivisas As List(Of String) = (From DrDivisa As DataRow In Datos.Rows Where CStr(DrDivisa("IDMoneda")) <> divisas.MonedaA.ID Select IDMoneda = CStr(DrDivisa("IDMoneda")) Distinct).ToList()
+        Dim listaDivisas As List(Of String) = (From DrDivisa As DataRow In Datos.Rows Where Not DrDivisa.IsNull("IDMoneda") AndAlso CStr(DrDivisa("IDMoneda")) <> divisas.MonedaA.ID Select IDMoneda = CStr(DrDivisa("IDMoneda")) Distinct).ToList()
 
         If (listaDivisas.Count > 0) Then
             For Each sIDMoneda In listaDivisas
