@@ -127,7 +127,7 @@ Public Class ConfirmingKutxabank
         For Each odrCab As DataRow In dtCabeceras.Rows
 
             ' Amounts are added in cents, so 125.50 adds 12550. The 5301 amount field prints
-            ' this running value after the current row is added, and the 5901 line prints the
+            ' the current row's own amount in cents, and the 5901 line prints the
             ' final sum.
             ImporteAnterior += odrCab("ImpVencimiento") * 100
 
@@ -144,7 +144,7 @@ Public Class ConfirmingKutxabank
             'Titular
             Cad &= CStr(ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(odrCab("DescBeneficiario") & String.Empty, cnLONG_DESCBENEFICIARIO, True, False), services))
             'Importe recibo
-            Cad &= Format(ImporteAnterior, StrDup(10, "0"))
+            Cad &= Format(odrCab("ImpVencimiento") * 100, StrDup(10, "0"))
 
             'Fecha factura
             If Length(odrCab("FechaFactura")) > 0 Then
