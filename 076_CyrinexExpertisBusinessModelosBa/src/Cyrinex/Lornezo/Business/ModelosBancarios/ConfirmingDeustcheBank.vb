@@ -203,7 +203,7 @@ Public Class ConfirmingDeustcheBank
                 ' Relleno a blancos
                 strLinea &= Space(12)
                 strLinea &= "013"
-                strLinea &= Mid(Trim(Nz(DRowAcred("DireccionPago"), String.Empty)), cnLONG_DIRECCIONPAGO + 1, cnLONG_DIRECCIONPAGO)
+                strLinea &= Left(Mid(Trim(Nz(DRowAcred("DireccionPago"), String.Empty)), cnLONG_DIRECCIONPAGO + 1, cnLONG_DIRECCIONPAGO) & Space(cnLONG_DIRECCIONPAGO), cnLONG_DIRECCIONPAGO)
 
                 ' Relleno a blancos
                 strLinea &= Space(181)
@@ -282,7 +282,7 @@ Public Class ConfirmingDeustcheBank
                         intNumRegs += 1
                         strLinea &= Left(drwPago("NFactura") & Space(17), 17)
 
-                        strLinea &= Right("00" & CDate(drwPago("FechaFactura")).Day, 2) & "." & Right("00" & Month(drwPago("FechaFactura")), 2) & "•" & Right(Year(drwPago("FechaFactura")), 2)
+                        strLinea &= Right("00" & CDate(drwPago("FechaFactura")).Day, 2) & "." & Right("00" & Month(drwPago("FechaFactura")), 2) & "." & Right(Year(drwPago("FechaFactura")), 2)
 
                         ' The absolute amount in cents goes in ten digits, followed by one sign
                         ' character: "-" for negative, a blank otherwise. For example, -12.50
