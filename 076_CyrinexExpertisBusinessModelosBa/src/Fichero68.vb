@@ -335,10 +335,10 @@ Public Class Fichero68
               strLinea = strLinea & "0" & cont.ToString
               strLinea = strLinea & ProcessServer.ExecuteTask(Of DataFormatearNumeros, String)(AddressOf General.FormatearNumeros, New DataFormatearNumeros(NCorrelativo, 7), services) & Ncontrol
               strLinea = strLinea & ProcessServer.ExecuteTask(Of DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New DataFormatearLongitud(linea15("NFactura") & String.Empty, cnLONG_CIFLINEA), services)
-              ' Every grouped line uses the payee's invoice date. The grouped invoice's due date
+              ' Every grouped line uses the grouped invoice's own date. The grouped invoice's due date
               ' is used only when that date is null.
               strLinea = strLinea & _
-               ProcessServer.ExecuteTask(Of DataFormatearFechas, String)(AddressOf General.FormatearFechas, New DataFormatearFechas(Nz(d34("FechaFactura"), linea15("FechaVencimiento")), cnFORMATO_FECHA), services)
+               ProcessServer.ExecuteTask(Of DataFormatearFechas, String)(AddressOf General.FormatearFechas, New DataFormatearFechas(Nz(linea15("FechaFactura"), linea15("FechaVencimiento")), cnFORMATO_FECHA), services)
               strLinea = strLinea & tmpVencimiento
               strLinea = strLinea & Tipo
 
