@@ -227,15 +227,15 @@ Public Class General
         ' "0000001200". A wider integer part is not cut, so the result grows past Longitud.
         strCeros = StrDup(data.Longitud - data.NumDecimales, "0")
         ' Formatea el número con la parte entera.
-        astrNumero = Split(data.Valor, ".")
-        ' Int rounds down, so the integer part of 12.7 is 12. The decimals come from the text
+        astrNumero = Split(data.Valor.ToString(System.Globalization.CultureInfo.InvariantCulture), ".")
+        ' Fix drops the fraction, so the integer part of 12.7 is 12. The decimals come from the text
         ' of Valor instead.
-        strParteEntera = Format(Int(data.Valor), strCeros)
+        strParteEntera = Format(Fix(data.Valor), strCeros)
 
         ' Formatea los decimales.
         strParteDecimal = Resultado
         If astrNumero.Length > 1 Then
-            strParteDecimal = astrNumero(1) & StrDup(data.NumDecimales - astrNumero(1).Length, "0")
+            strParteDecimal = Left(astrNumero(1) & StrDup(data.NumDecimales, "0"), data.NumDecimales)
         Else
             strParteDecimal = StrDup(data.NumDecimales, "0")
         End If
