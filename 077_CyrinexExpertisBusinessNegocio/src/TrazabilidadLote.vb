@@ -95,7 +95,10 @@ Public Class TrazabilidadLote
                 e.Lote, e.Ubicacion, e.IDDocumento, e.Documento, e.FechaDocumento, e.Cantidad, e.Cantidad2, _
                 e.IDClienteProveedor, e.RazonSocial, e.Color)
         Next
-        data = dt
+        data.Rows.Clear()
+        For Each rg As DataRow In dt.Rows
+            data.ImportRow(rg)
+        Next
     End Sub
 
 #End Region
@@ -137,6 +140,8 @@ Public Class TrazabilidadLote
 
             ProcessServer.ExecuteTask(Of TrazabilidadDatos)(AddressOf GetDestinoRcs, data, services)
         Next
+
+        If data.TrazabilidadDestino Is Nothing Then data.TrazabilidadDestino = data.TrazabilidadOrigen.Clone()
 
         ProcessServer.ExecuteTask(Of DataTable)(AddressOf EliminarDuplicados, data.TrazabilidadDestino, services)
 
