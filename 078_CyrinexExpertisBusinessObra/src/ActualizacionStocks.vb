@@ -143,8 +143,8 @@ Public Class ActualizacionStocks
                 End If
                 ' Only the first result is checked before the control rows just created are
                 ' deleted. An empty result, for example from a line already fully updated,
-                ' keeps them.
-                If vResul.Length > 0 AndAlso vResul(0).Estado = 0 Then
+                ' also deletes them.
+                If vResul.Length = 0 OrElse vResul(0).Estado = 0 Then
                     Dim p As New ObraMaterialControlLote
                     p.Delete(data.dtLoteControl)
                 End If
