@@ -139,9 +139,9 @@ Partial Public Class ActualizarPrecios
                                     data.Importe = CDbl(drs(0)("ImpPrevGastoA"))
                                     drs(0)("ImpPrevGastoA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf IncrementarImporte, data, services)
                                 End If
-                                ' The rule runs on the sale amount, not on the cost that was just
-                                ' changed.
-                                drs(0) = oGasto.ApplyBusinessRule("ImpPrevGastoVentaA", drs(0)("ImpPrevGastoVentaA"), drs(0))
+                                ' The rule runs on the cost, so values that depend on it are
+                                ' recalculated.
+                                drs(0) = oGasto.ApplyBusinessRule("ImpPrevGastoA", drs(0)("ImpPrevGastoA"), drs(0))
                             Case BusinessEnum.enumTipoActualizacionPreciosObras.precio
                                 ' A line with zero cost gets a zero sale amount instead of an
                                 ' increased one.
