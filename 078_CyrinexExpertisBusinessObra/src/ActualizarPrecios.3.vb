@@ -52,8 +52,8 @@ Partial Public Class ActualizarPrecios
                                 If drLinVar(0)("ImpPrevVariosA") = 0 Then
                                     drLinVar(0)("ImpPrevVariosVentaA") = 0
                                 Else
-                                    data.Importe = CType(drLinVar(0)("ImpPrevVariosA"), Double)
-                                    drLinVar(0)("ImpPrevVariosA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf IncrementarImporte, data, services)
+                                    data.Importe = CType(drLinVar(0)("ImpPrevVariosVentaA"), Double)
+                                    drLinVar(0)("ImpPrevVariosVentaA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf IncrementarImporte, data, services)
                                 End If
                                 drLinVar(0) = f.ApplyBusinessRule("ImpPrevVariosVentaA", drLinVar(0)("ImpPrevVariosVentaA"), drLinVar(0))
                             Case enumTipoActualizacionPreciosObras.MargenBeneficio
