@@ -59,8 +59,8 @@ Partial Public Class ActualizarPrecios
                             If drVariosPresup(0)("ImpPresupVariosA") = 0 Then
                                 drVariosPresup(0)("ImpPresupVariosVentaA") = 0
                             Else
-                                data.Importe = CDbl(drVariosPresup(0)("ImpPresupVariosA"))
-                                drVariosPresup(0)("ImpPresupVariosA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.IncrementarImporte, data, services)
+                                data.Importe = CDbl(drVariosPresup(0)("ImpPresupVariosVentaA"))
+                                drVariosPresup(0)("ImpPresupVariosVentaA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.IncrementarImporte, data, services)
                             End If
                             drVariosPresup(0) = ObraPresupuesto_VariosBE.ApplyBusinessRule("ImpPresupVariosVentaA", drVariosPresup(0)("ImpPresupVariosVentaA"), drVariosPresup(0))
                         ElseIf (data.TipoActualizacion = enumTipoActualizacionPreciosObras.ImporteVentaRevision) Then
@@ -142,8 +142,8 @@ Partial Public Class ActualizarPrecios
                                 If drTrabajoObra(0)("ImpPrevTrabajoA") = 0 Then
                                     drTrabajoObra(0)("ImpPrevTrabajoVentaA") = 0
                                 Else
-                                    data.Importe = CDbl(drTrabajoObra(0)("ImpPrevTrabajoA"))
-                                    drTrabajoObra(0)("ImpPrevTrabajoA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.IncrementarImporte, data, services)
+                                    data.Importe = CDbl(drTrabajoObra(0)("ImpPrevTrabajoVentaA"))
+                                    drTrabajoObra(0)("ImpPrevTrabajoVentaA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.IncrementarImporte, data, services)
                                 End If
                                 drTrabajoObra(0) = ObraTrabajoBE.ApplyBusinessRule("ImpPrevTrabajoVentaA", drTrabajoObra(0)("ImpPrevTrabajoVentaA"), drTrabajoObra(0))
                             ElseIf (data.TipoActualizacion = enumTipoActualizacionPreciosObras.ImporteVentaRevision) Then
