@@ -27,7 +27,7 @@ Public Class AvanceTrabajo
         dt = oDE.Filter("vNegTrabajoAvancePrevisto", New NumberFilterItem("IDTrabajo", data.IDTrabajo))
 
         'Aquí se obtiene la qprev real y se calcula el porcentaje 100% =QPrev que tiene la obra
-        Dim TotalQprev As Integer = 0
+        Dim TotalQprev As Double = 0
 
         ' With no rows in the view, nothing is deleted or regenerated.
         If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
@@ -41,8 +41,7 @@ Public Class AvanceTrabajo
             filterQprev = New NumberFilterItem("QPrev", FilterOperator.Distinct, 0)
             f = filterQprev.Compose(New AdoFilterComposer)
             For Each row In dt.Select(f)
-                ' TotalQprev is an Integer, so each QPrev is rounded to a whole number as it
-                ' is added.
+                ' TotalQprev is a Double, so each QPrev is added without rounding.
                 TotalQprev = TotalQprev + row("QPrev")
             Next
 
@@ -60,7 +59,7 @@ Public Class AvanceTrabajo
             End If
 
             PorcentajePrevisto = 0
-            PorcentajePrevisto = xRound(100 * AvancePrevisto / TotalQprev, 2)
+            If TotalQprev <> 0 Then PorcentajePrevisto = xRound(100 * AvancePrevisto / TotalQprev, 2)
             'Borramos el avance de los trabajos antes de generar los nuevos.
             ProcessServer.ExecuteTask(Of Integer)(AddressOf BorrarAvance, data.IDTrabajo, services)
 
@@ -159,9 +158,9 @@ Public Class AvanceTrabajo
             Case enumcpPeriodo.Mensual
                 Periodos = DateDiff(DateInterval.Month, data.FechaInicioTrabajo, data.FechaFinTrabajo, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays) + 1
             Case enumcpPeriodo.Anual
-                ' Unlike the other cases there is no +1: this counts year boundaries crossed,
-                ' so dates within one calendar year give 0 periods.
-                Periodos = DateDiff(DateInterval.Year, data.FechaInicioTrabajo, data.FechaFinTrabajo)
+                ' Like the other cases, +1 counts the starting year, so dates within one
+                ' calendar year give 1 period.
+                Periodos = DateDiff(DateInterval.Year, data.FechaInicioTrabajo, data.FechaFinTrabajo) + 1
         End Select
         ' "/" divides as Double and CInt rounds half to even, so the count is rounded, not
         ' truncated. 10 days in blocks of 4 gives 2.5, which becomes 2 periods; 14 days gives
@@ -321,13 +320,13 @@ Public Class AvanceTrabajo
                 ' Only the side chosen by CalcularRespecto is summed and the other stays 0.
                 ' The gap is therefore planned minus that side's real progress: 300 planned
                 ' against 250 certified gives 50.
-                Dim AvancePrevistoAcumulado As Double = dt.Compute("SUM(AvancePrevisto) ", Res)
+                Dim AvancePrevistoAcumulado As Double = SumaCompute(dt, "SUM(AvancePrevisto) ", Res)
                 Dim AvanceRealClienteAcumulado As Double = 0
                 Dim AvanceRealProduccionAcumulado As Double = 0
                 If data.CalcularRespecto = dataRehacerPeriodos.enumCalcularDiferencia.PorCliente Then
-                    AvanceRealClienteAcumulado = dt.Compute("SUM(AvanceRealCliente) ", Res)
+                    AvanceRealClienteAcumulado = SumaCompute(dt, "SUM(AvanceRealCliente) ", Res)
                 Else
-                    AvanceRealProduccionAcumulado = dt.Compute("SUM(AvanceRealProduccion) ", Res)
+                    AvanceRealProduccionAcumulado = SumaCompute(dt, "SUM(AvanceRealProduccion) ", Res)
                 End If
 
                 f.Add(New NumberFilterItem("Periodo", data.Periodo))
@@ -363,16 +362,16 @@ Public Class AvanceTrabajo
                 Res = OFDif.Compose(New AdoFilterComposer)
 
                 ' Same gap as in IncrementarPeriodo.
-                Dim AvancePrevistoAcumulado As Double = dt.Compute("SUM(AvancePrevisto) ", Res)
+                Dim AvancePrevistoAcumulado As Double = SumaCompute(dt, "SUM(AvancePrevisto) ", Res)
                 Dim AvanceRealClienteAcumulado As Double = 0
                 Dim AvanceRealProduccionAcumulado As Double = 0
                 If data.CalcularRespecto = dataRehacerPeriodos.enumCalcularDiferencia.PorCliente Then
-                    AvanceRealClienteAcumulado = dt.Compute("SUM(AvanceRealCliente) ", Res)
+                    AvanceRealClienteAcumulado = SumaCompute(dt, "SUM(AvanceRealCliente) ", Res)
                 Else
-                    AvanceRealProduccionAcumulado = dt.Compute("SUM(AvanceRealProduccion) ", Res)
+                    AvanceRealProduccionAcumulado = SumaCompute(dt, "SUM(AvanceRealProduccion) ", Res)
                 End If
 
-                f.Add(New NumberFilterItem("Periodo", FilterOperator.Distinct, data.UltimoPeriodoCerrado))
+                f.Add(New NumberFilterItem("Periodo", FilterOperator.GreaterThan, data.UltimoPeriodoCerrado))
                 ' The gap is divided evenly: a gap of 60, with 10 periods and 4 as the last
                 ' closed one, adds 10 to each period.
                 Dim nPeriodosParaRepartir As Integer = dt.Rows.Count - data.UltimoPeriodoCerrado
@@ -407,13 +406,13 @@ Public Class AvanceTrabajo
                 OFDif.Add(New NumberFilterItem("AvanceRealProduccion", FilterOperator.Distinct, 0))
                 Res = OFDif.Compose(New AdoFilterComposer)
 
-                Dim AvancePrevistoAcumulado As Double = dt.Compute("SUM(AvancePrevisto) ", Res)
+                Dim AvancePrevistoAcumulado As Double = SumaCompute(dt, "SUM(AvancePrevisto) ", Res)
                 Dim AvanceRealClienteAcumulado As Double = 0
                 Dim AvanceRealProduccionAcumulado As Double = 0
                 If data.CalcularRespecto = dataRehacerPeriodos.enumCalcularDiferencia.PorCliente Then
-                    AvanceRealClienteAcumulado = dt.Compute("SUM(AvanceRealCliente) ", Res)
+                    AvanceRealClienteAcumulado = SumaCompute(dt, "SUM(AvanceRealCliente) ", Res)
                 Else
-                    AvanceRealProduccionAcumulado = dt.Compute("SUM(AvanceRealProduccion) ", Res)
+                    AvanceRealProduccionAcumulado = SumaCompute(dt, "SUM(AvanceRealProduccion) ", Res)
                 End If
 
                 Dim dr As DataRow = dt.NewRow
@@ -440,6 +439,12 @@ Public Class AvanceTrabajo
             End If
         End If
     End Sub
+
+    Private Shared Function SumaCompute(ByVal dt As DataTable, ByVal Expresion As String, ByVal Res As String) As Double
+        Dim Suma As Object = dt.Compute(Expresion, Res)
+        If IsDBNull(Suma) Then Return 0
+        Return CDbl(Suma)
+    End Function
 
 #End Region
 
