@@ -150,7 +150,7 @@ Public Class AvisoRetorno
                                                              oLAlbaran("ARContactoObra") & String.Empty, oLAlbaran("ARTelefono") & String.Empty, _
                                                              oLAlbaran("ARRecogidoPor") & String.Empty, oLAlbaran("ARMatricula") & String.Empty, _
                                                              oLAlbaran("ARFechaAvisoRecogida") & String.Empty, _
-                                                             oLAlbaran("ARFechaPrevistaRetorno"), _
+                                                             Nz(oLAlbaran("ARFechaPrevistaRetorno"), Date.MinValue), _
                                                              oLAlbaran("ARTexto") & String.Empty, Nz(oLAlbaran("ARQAvisoRetorno"), 0))
             End If
 
@@ -227,7 +227,7 @@ Public Class AvisoRetorno
         If Length(data.FechaAvisoRecogida) > 0 Then
             drNewHAviso("ARFechaAvisoRecogida") = data.FechaAvisoRecogida
         End If
-        If Length(data.FechaPrevistaRetorno) > 0 Then
+        If data.FechaPrevistaRetorno <> Date.MinValue Then
             drNewHAviso("ARFechaPrevistaRetorno") = data.FechaPrevistaRetorno
         End If
         drNewHAviso("ARTexto") = data.TextoAviso
