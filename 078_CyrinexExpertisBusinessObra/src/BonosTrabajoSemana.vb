@@ -112,7 +112,7 @@ Public Class BonosTrabajoSemana
                                 modControl.ApplyBusinessRule("HorasRealMod", Nz(rDatos(nomCol), 0), existLine, Nothing)
                             End If
                         Else
-                            If rDatos(nomCol) <> 0 Then
+                            If Nz(rDatos(nomCol), 0) <> 0 Then
                                 existLine = dtLinMod.NewRow
                                 ' The ID is assigned before saving so it can go into lineasHora
                                 ' and escape deletion.
