@@ -259,6 +259,9 @@ Partial Public Class CalculoFacturacion
 
         oDTHists = (New DataEngine).Filter("tbPreventivoContadorHist", Filtro, "Fecha, UltimaMedida", sSelect2)
 
+        data.infoCalculo.QContadorInicial = 0
+        data.infoCalculo.QContadorFinal = 0
+
         If Not oDTHists Is Nothing AndAlso oDTHists.Rows.Count > 0 Then
 
             data.infoCalculo.QContadorInicial = Nz(oDTHists.Rows(0)("UltimaMedida"), 0)
@@ -299,7 +302,7 @@ Partial Public Class CalculoFacturacion
                 data.infoCalculo.IDLineaAlbaranRetorno = oDT.Rows(0)("IDLineaAlbaranRetorno")
 
                 ' Identificamos el albaran al que pertenece el retorno
-                oDtRetorno = (New DataEngine).Filter("vAlbaranVentaLinea", New NumberFilterItem("IDLineaAlbaran", data.infoAlbaran.IDLineaAlbaran))
+                oDtRetorno = (New DataEngine).Filter("vAlbaranVentaLinea", New NumberFilterItem("IDLineaAlbaran", data.infoCalculo.IDLineaAlbaranRetorno))
 
                 If Not oDtRetorno Is Nothing AndAlso oDtRetorno.Rows.Count > 0 Then
                     data.infoCalculo.IDAlbaranRetorno = oDtRetorno.Rows(0)("IDAlbaran")
