@@ -64,11 +64,11 @@ Partial Public Class CalculoFacturacion
                             ' The note's price is spread over the daily limit before the
                             ' increase, e.g. Precio 30, limit 8, 25% gives 30 / 8 * 1.25 =
                             ' 4.6875.
-                            precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                            precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                         Else
                             ' With no daily limit the increase applies to the whole price,
                             ' e.g. 30 * 1.25 = 37.5.
-                            precio = data.infoAlbaran.Precio * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                            precio = data.infoAlbaran.Precio * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                         End If
                     Case otaCalcSeguroAlquiler.ImporteFijo
                         strSeguimiento &= " Importe Fijo." + vbNewLine
@@ -107,9 +107,9 @@ Partial Public Class CalculoFacturacion
                             If data.LimiteOcupacionDiaria <> 0 Then
                                 ' Same spread over the daily limit as the item level: price /
                                 ' limit * (1 + percent / 100).
-                                precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                                precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                             Else
-                                precio = data.infoAlbaran.Precio * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                                precio = data.infoAlbaran.Precio * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                             End If
                         Case otaCalcSeguroAlquiler.ImporteFijo
                             strSeguimiento &= AdminData.GetMessageText(" Importe Fijo.") + vbNewLine
@@ -141,9 +141,9 @@ Partial Public Class CalculoFacturacion
                                 precio = 0
                                 importeFijo = False
                                 If data.LimiteOcupacionDiaria <> 0 Then
-                                    precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                                    precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                                 Else
-                                    precio = data.infoAlbaran.Precio * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                                    precio = data.infoAlbaran.Precio * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                                 End If
                             Case otaCalcSeguroAlquiler.ImporteFijo
                                 strSeguimiento &= AdminData.GetMessageText(" Importe Fijo.") + vbNewLine
@@ -175,9 +175,9 @@ Partial Public Class CalculoFacturacion
                                     precio = 0
                                     importeFijo = False
                                     If data.LimiteOcupacionDiaria <> 0 Then
-                                        precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                                        precio = (data.infoAlbaran.Precio / data.LimiteOcupacionDiaria) * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                                     Else
-                                        precio = data.infoAlbaran.Precio * (1 + (dvTarifas(0).Row("PorcentajeSeguro") / 100))
+                                        precio = data.infoAlbaran.Precio * (1 + (Nz(dvTarifas(0).Row("PorcentajeSeguro"), 0) / 100))
                                     End If
                                 Case otaCalcSeguroAlquiler.ImporteFijo
                                     strSeguimiento &= AdminData.GetMessageText(" Importe Fijo.") + vbNewLine
