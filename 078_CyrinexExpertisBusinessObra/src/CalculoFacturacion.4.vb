@@ -160,6 +160,9 @@ Partial Public Class CalculoFacturacion
                     drvConsumo.Item("QTiempo") = 1
                     drvConsumo.Item("ConsumoAlquiler") = bFacturarAlquiler
                     drvConsumo.Item("Precio") = dr.Item("Precio")
+                    drvConsumo.Item("Dto1") = dr.Item("Dto1")
+                    drvConsumo.Item("Dto2") = dr.Item("Dto2")
+                    drvConsumo.Item("Dto3") = dr.Item("Dto3")
                     oDatosConsumo = New GeneralObras.datosAplicarDtos(Nz(dr.Item("Precio"), 0), Nz(dr.Item("QServida"), 0), _
                                                                1.0, dr.Item("Dto1"), _
                                                                dr.Item("Dto2"), dr.Item("Dto3"))
