@@ -140,7 +140,6 @@ Partial Public Class CalculoFacturacion
             Dim drs() As DataRow = data.dtVencimientos.Select("", "IDCliente, IDObra")
             Dim j As Integer = 0
             For Each aux In drs
-                ImporteSuma += Nz(aux("Importe"), 0)
                 If j <> aux("IDObra") Then
                     ' A null IDObra is tracked as -1.
                     j = Nz(aux("IDObra"), -1)
@@ -152,10 +151,11 @@ Partial Public Class CalculoFacturacion
                     End If
                     drObra("IDCliente") = aux("IDCliente")
                     drObra("NObra") = aux("NObra")
-                    drObra("Importe") = ImporteSuma
-                    dtObra.Rows.Add(drObra)
                     ImporteSuma = 0
+                    dtObra.Rows.Add(drObra)
                 End If
+                ImporteSuma += Nz(aux("Importe"), 0)
+                drObra("Importe") = ImporteSuma
             Next
 
         End If
