@@ -67,9 +67,9 @@ Partial Public Class CalculoFacturacion
                 ' NuevoVencimiento reads data.infoAlbaran and data.infoCalculo, so both must
                 ' be set before it is called.
                 drNew("IDArticulo") = dr("IDArticulo")
-                ' QInterna and QAFacturar are both taken from the served quantity.
-                drNew("QInterna") = dr("QServida")
-                drNew("QAFacturar") = dr("QServida")
+                ' QInterna and QAFacturar are both taken from the unbilled quantity.
+                drNew("QInterna") = dr("QSinFacturar")
+                drNew("QAFacturar") = dr("QSinFacturar")
                 ' QTiempo is fixed at 1, and the same 1 is passed to the discount calculation
                 ' below. The amount therefore covers a single period whatever the dates are.
                 drNew("QTiempo") = 1
@@ -80,8 +80,8 @@ Partial Public Class CalculoFacturacion
                 drNew("Dto3") = dr("Dto3")
 
                 ' Determinamos el importe
-                Dim o As New GeneralObras.datosAplicarDtos(CDbl(dr("Precio")), CDbl(dr("QServida")), 1, CDbl(dr("Dto1")), CDbl(dr("Dto2")), CDbl(dr("Dto3")))
-                ' The amount is computed from price, served quantity and the three discounts
+                Dim o As New GeneralObras.datosAplicarDtos(CDbl(dr("Precio")), CDbl(dr("QSinFacturar")), 1, CDbl(dr("Dto1")), CDbl(dr("Dto2")), CDbl(dr("Dto3")))
+                ' The amount is computed from price, unbilled quantity and the three discounts
                 ' by GeneralObras.AplicarDtos.
                 drNew("Importe") = ProcessServer.ExecuteTask(Of GeneralObras.datosAplicarDtos, Double)(AddressOf GeneralObras.AplicarDtos, o, services)
 
@@ -233,7 +233,7 @@ Partial Public Class CalculoFacturacion
                         ' Si se cumplen las condiciones, actualizamos los datos del vencimiento y de la prefactura
                         data.infoVencimiento = New dataVencimiento(drVto)
                         ' Datos de la linea de Prefactura (HeredamosTodos los datos).
-                        data.infoPrefactura = New dataPrefactura(dtPre.Rows(0))
+                        data.infoPrefactura = New dataPrefactura(drBusquedaPre(0))
 
                         ' nVto counts only matched due rows, so IDVencimiento runs 1, 2, 3…
                         ' across the whole report.
@@ -304,7 +304,7 @@ Partial Public Class CalculoFacturacion
 
 
                         If Length(data.infoVencimiento.FechaDesdeAlquiler) > 0 Then
-                            data.infoVencimiento.FechaDesdeAlquiler = data.infoVencimiento.FechaDesdeFacturar
+                            drW("FechaDesdeAlquiler") = data.infoVencimiento.FechaDesdeAlquiler
                         End If
 
                         ' With minimum days set, the report shows the earlier of the rental
