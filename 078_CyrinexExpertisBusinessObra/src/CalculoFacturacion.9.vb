@@ -99,7 +99,7 @@ Partial Public Class CalculoFacturacion 'creada aqui para parearlo con la clase 
                         Costeinfo = servicio.GetEntity(dataTasa.ArticuloTasa)
                         DataIvaArticulo = New ProcesoComercial.DataIvaArticuloCliente(dr("IDCliente"), dataTasa.ArticuloTasa, 0)
                         Iva = ProcessServer.ExecuteTask(Of ProcesoComercial.DataIvaArticuloCliente, String)(AddressOf ProcesoComercial.GetIva, DataIvaArticulo, services)
-                        If Length(Iva) > 0 Then nuevofactor = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, Iva, services)
+                        If Length(Iva) > 0 Then nuevofactor = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, Iva, services) Else nuevofactor = 0
 
 
                         ' Customer, address, bank and job data on the fee line come from the
@@ -155,6 +155,7 @@ Partial Public Class CalculoFacturacion 'creada aqui para parearlo con la clase 
         Dim TotalIvaLinea As Double
         Dim TotalLinea As Double
         Dim Factor As Double
+        Dim BaseTipo As Double
         Dim Registros() As DataRow
 
         If Not data.dt Is Nothing AndAlso data.dt.Rows.Count > 0 Then
@@ -178,10 +179,12 @@ Partial Public Class CalculoFacturacion 'creada aqui para parearlo con la clase 
                     TotalLineas = 0
                     TotalIvaLinea = 0
                     TotalLinea = 0
-                    Registros = data.dt.Copy.Select("Agrupacion='" & dr("Agrupacion") & "'")
+                    provIva = String.Empty
+                    Registros = data.dt.Copy.Select("Agrupacion='" & dr("Agrupacion") & "'", "IDTipoIva")
                     For Each drr In Registros
-                        If provIva <> dr("IDTipoIVA") Then
-                            provIva = dr("IDTipoIVA")
+                        If provIva <> drr("IDTipoIVA") Then
+                            provIva = drr("IDTipoIVA")
+                            Factor = 0
                             If Len(provIva) > 0 Then
                                 Dim oTipoIva As New TipoIva
                                 Dim dtIva As DataTable = oTipoIva.SelOnPrimaryKey(provIva)
@@ -190,13 +193,14 @@ Partial Public Class CalculoFacturacion 'creada aqui para parearlo con la clase 
                                     Factor = Nz(dtIva.Rows(0).Item("factor"), 0) / 100
                                 End If
                             End If
-                            TotalLineas = 0
-                            For Each n In data.dt.Copy.Select("Agrupacion='" & dr("Agrupacion") & "' and IDTipoIVA='" & dr("IDTipoIva") & "'")
+                            BaseTipo = 0
+                            For Each n In data.dt.Copy.Select("Agrupacion='" & dr("Agrupacion") & "' and IDTipoIVA='" & drr("IDTipoIva") & "'")
                                 ' Each line is rounded before it is added. The sum can therefore
                                 ' differ from rounding the raw total once.
-                                TotalLineas = TotalLineas + xRound(n("ImporteLineas"), data.RedondeoImp)
+                                BaseTipo = BaseTipo + xRound(n("ImporteLineas"), data.RedondeoImp)
                             Next
-                            TotalIvaLinea = TotalIvaLinea + xRound(TotalLineas * Factor, data.RedondeoImp) ' Us_Iva_Linea_grabar
+                            TotalLineas = TotalLineas + BaseTipo
+                            TotalIvaLinea = TotalIvaLinea + xRound(BaseTipo * Factor, data.RedondeoImp) ' Us_Iva_Linea_grabar
                             TotalLinea = TotalLineas + TotalIvaLinea
                         End If
 
