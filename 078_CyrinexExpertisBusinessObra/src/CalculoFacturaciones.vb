@@ -55,14 +55,14 @@ Partial Public Class CalculoFacturacion
                 ' The instalment id is concatenated without quotes, so it is compared as a number.
                 ' Only the first matching row is used.
                 dvFacturasAux2 = New DataView(DTFacturasAux2, "IDVencimiento=" & Fila("IdVencimiento"), "", DataViewRowState.CurrentRows)
-                If Not IsNothing(dvFacturasAux2.Item(0)) Then
+                If dvFacturasAux2.Count > 0 Then
                     NDecimalesImp = dvFacturasAux2.Item(0).Item("NDecimalesImp")
 
                     ' With customer conditions on, the grouping comes from the customer's setting.
                     ' Otherwise it comes from the grouping requested. Either way, the key is read
                     ' from the column for that grouping.
                     If data.CondicionesCliente Then
-                        Select Case CInt("AgrupFacturaObra")
+                        Select Case CInt(Fila("AgrupFacturaObra"))
                             Case enummcAgrupFacturaObra.Cliente
                                 Agrupacion = dvFacturasAux2.Item(0).Item("PorCliente")
                             Case enummcAgrupFacturaObra.Obra
@@ -108,7 +108,7 @@ Partial Public Class CalculoFacturacion
                             ' factor found then.
                             DatosArtCliente = New DataIvaArticuloCliente(Fila("IDCliente"), IdArticuloSeguro, 0)
                             IDTipoIVAArticulo = ProcessServer.ExecuteTask(Of DataIvaArticuloCliente, String)(AddressOf ProcesoComercial.GetIva, DatosArtCliente, services)
-                            If Length(IDTipoIVAArticulo) > 0 Then FactorIvaArt = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, IDTipoIVAArticulo, services)
+                            If Length(IDTipoIVAArticulo) > 0 Then FactorIvaArt = ProcessServer.ExecuteTask(Of String, Double)(AddressOf TipoIva.GetFactorIva, IDTipoIVAArticulo, services) Else FactorIvaArt = 0
 
                             ' A new insurance line is created only for a positive amount. A zero
                             ' amount adds no line, and a later instalment with the same keys can
