@@ -171,7 +171,7 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
 
             ' Appending String.Empty turns a DBNull original into an empty string, so a first
             ' client also counts as a change.
-            If Length(data.Row("IDCliente")) > 0 AndAlso data.Row("IDCliente") <> data.Row("IDCliente", DataRowVersion.Original) & String.Empty Then
+            If Length(data.Row("IDCliente")) > 0 AndAlso (data.Row.RowState = DataRowState.Added OrElse data.Row("IDCliente") <> data.Row("IDCliente", DataRowVersion.Original) & String.Empty) Then
                 Dim criterio As String = New NumberFilterItem("IDLocal", data.Row("IDLocal")).Compose(New AdoFilterComposer)
                 Dim drComprador() As DataRow
                 Dim drContComp As DataRow
@@ -244,9 +244,9 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
             If (Nz(data.Row("IDTrastero1"), -1) <> IDTrastero1) Or (data.Row("IDCliente") & String.Empty <> IDCliente) Then
                 Dim dtPromoLocal As ProcesoObraPromo.dataInfoVinculacionLocal
                 If Length(data.Row("IDTrastero1")) > 0 Then
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDTrastero1")), CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")), True)
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDTrastero1")), data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)), True)
                 Else
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDTrastero1, CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")))
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDTrastero1, data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)))
                 End If
 
                 ProcessServer.ExecuteTask(Of dataInfoVinculacionLocal)(AddressOf VincularDesvinculaLocal, dtPromoLocal, services)
@@ -255,9 +255,9 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
             If (Nz(data.Row("IDTrastero2"), -1) <> IDTrastero2) Or (data.Row("IDCliente") & String.Empty <> IDCliente) Then
                 Dim dtPromoLocal As ProcesoObraPromo.dataInfoVinculacionLocal
                 If Length(data.Row("IDTrastero2")) > 0 Then
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDTrastero2")), CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")), True)
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDTrastero2")), data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)), True)
                 Else
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDTrastero2, CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")))
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDTrastero2, data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)))
                 End If
 
                 ProcessServer.ExecuteTask(Of dataInfoVinculacionLocal)(AddressOf VincularDesvinculaLocal, dtPromoLocal, services)
@@ -266,9 +266,9 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
             If (Nz(data.Row("IDGaraje1"), -1) <> IDGaraje1) Or (data.Row("IDCliente") & String.Empty <> IDCliente) Then
                 Dim dtPromoLocal As ProcesoObraPromo.dataInfoVinculacionLocal
                 If Length(data.Row("IDGaraje1")) > 0 Then
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDGaraje1")), CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")), True)
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDGaraje1")), data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)), True)
                 Else
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDGaraje1, CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")))
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDGaraje1, data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)))
                 End If
 
                 ProcessServer.ExecuteTask(Of dataInfoVinculacionLocal)(AddressOf VincularDesvinculaLocal, dtPromoLocal, services)
@@ -277,9 +277,9 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
             If (Nz(data.Row("IDGaraje2"), -1) <> IDGaraje2) Or (data.Row("IDCliente") & String.Empty <> IDCliente) Then
                 Dim dtPromoLocal As ProcesoObraPromo.dataInfoVinculacionLocal
                 If Length(data.Row("IDGaraje2")) > 0 Then
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDGaraje2")), CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")), True)
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(CInt(data.Row("IDGaraje2")), data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)), True)
                 Else
-                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDGaraje2, CStr(data.Row("IDCliente")), CDate(data.Row("FechaVenta")))
+                    dtPromoLocal = New ProcesoObraPromo.dataInfoVinculacionLocal(IDGaraje2, data.Row("IDCliente") & String.Empty, CDate(Nz(data.Row("FechaVenta"), Nothing)))
                 End If
 
                 ProcessServer.ExecuteTask(Of dataInfoVinculacionLocal)(AddressOf VincularDesvinculaLocal, dtPromoLocal, services)
@@ -329,9 +329,9 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
                 ' one as not sold.
                 dtLocal.Rows(0)("Vendido") = data.Vincular
 
-                ' Each call moves the type's QVendida by exactly one in the database, whatever
-                ' Vendido held before on the unit.
-                If Length(dtLocal.Rows(0)("IDTipoLocal")) > 0 Then
+                ' A call moves the type's QVendida by one in the database only when Vendido
+                ' on the unit actually changes.
+                If Length(dtLocal.Rows(0)("IDTipoLocal")) > 0 AndAlso CBool(Nz(dtLocal.Rows(0)("Vendido", DataRowVersion.Original), False)) <> data.Vincular Then
                     data.IDTipoLocal = dtLocal.Rows(0)("IDTipoLocal")
                     ProcessServer.ExecuteTask(Of dataInfoVinculacionLocal)(AddressOf ActualizarQVendidaLocal, data, services)
                 End If
