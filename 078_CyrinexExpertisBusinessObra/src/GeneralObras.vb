@@ -495,9 +495,11 @@ Public Class GeneralObras
 
                 End If
 
-                data.Current("DtoVenta1") = dTarifa.Dto1
-                data.Current("DtoVenta2") = dTarifa.Dto2
-                data.Current("DtoVenta3") = dTarifa.Dto3
+                If Not dTarifa Is Nothing Then
+                    data.Current("DtoVenta1") = dTarifa.Dto1
+                    data.Current("DtoVenta2") = dTarifa.Dto2
+                    data.Current("DtoVenta3") = dTarifa.Dto3
+                End If
 
             End If
 
@@ -874,7 +876,7 @@ Public Class GeneralObras
             data("ImpPresupQTrabajoVentaA") = xRound(Nz(data("ImpPresupQTrabajoVentaA"), 0), monedaA.NDecimalesImporte)
         End If
         If data.ContainsKey("ImpQPresupA") Then
-            data("ImpPresupQTrabajoVentaA") = xRound(Nz(data("ImpPresupQTrabajoVentaA"), 0), monedaA.NDecimalesImporte)
+            data("ImpQPresupA") = xRound(Nz(data("ImpQPresupA"), 0), monedaA.NDecimalesImporte)
         End If
         If data.ContainsKey("ImpQPresupVentaA") Then
             data("ImpQPresupVentaA") = xRound(Nz(data("ImpQPresupVentaA"), 0), monedaA.NDecimalesImporte)
@@ -1245,9 +1247,15 @@ Public Class GeneralObras
             Dim moneda As MonedaInfo = Info.GetMoneda(data("IDMoneda"), Nz(data("FechaVencimiento"), Today))
 
             'Si la fecha vencimiento es distinta entonces tomamos el cambio de esa fecha
-            data("ImpVencimiento") = xRound(Nz(data("ImpVencimientoA"), 0) / data("CambioA"), moneda.NDecimalesImporte)
-            data("ImpIva") = xRound(Nz(data("ImpIvaA"), 0) / data("CambioA"), moneda.NDecimalesImporte)
-            data("ImpTotal") = xRound(Nz(data("ImpTotalA"), 0) / data("CambioA"), moneda.NDecimalesImporte)
+            If (data("CambioA") <> 0) Then
+                data("ImpVencimiento") = xRound(Nz(data("ImpVencimientoA"), 0) / data("CambioA"), moneda.NDecimalesImporte)
+                data("ImpIva") = xRound(Nz(data("ImpIvaA"), 0) / data("CambioA"), moneda.NDecimalesImporte)
+                data("ImpTotal") = xRound(Nz(data("ImpTotalA"), 0) / data("CambioA"), moneda.NDecimalesImporte)
+            Else
+                data("ImpVencimiento") = 0
+                data("ImpIva") = 0
+                data("ImpTotal") = 0
+            End If
 
             Dim monedaB As MonedaInfo = Info.MonedaB
 
