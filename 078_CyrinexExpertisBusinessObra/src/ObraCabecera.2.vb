@@ -57,7 +57,7 @@ Partial Public Class ObraCabecera
         If Length(data.Value) > 0 Then
             If IsNumeric(data.Value) Then
                 ' Zero and values above 31 are outside any month.
-                If data.Value > 31 Or data.Value = 0 Then
+                If data.Value > 31 Or data.Value <= 0 Then
                     ApplicationService.GenerateError("El valor debe estar comprendido entre los días del mes.")
                 ElseIf data.Value > 27 Then
                     ApplicationService.GenerateError("El día de facturación que ha introducido es considerado como un día de final de més y para este tipo de facturación no hay que rellenar este campo.")
@@ -100,7 +100,7 @@ Partial Public Class ObraCabecera
             ' With ImpPrevVentaA 1000, GastosGenerales 13 and BeneficioIndustrial 6, the base is
             ' 1000 + 130 + 60 = 1190.
             Dim ImporteBase As Object = Nz(data.Current("ImpPrevVentaA"), 0) + Nz(data.Current("ImpPrevVentaA"), 0) * Nz(data.Current("GastosGenerales"), 0) / 100 + Nz(data.Current("ImpPrevVentaA"), 0) * Nz(data.Current("BeneficioIndustrial"), 0) / 100
-            Dim ImporteCoef As Object = Nz(data.Current("ImpPrevVentaA"), 0) + Nz(data.Current("BeneficioIndustrial"), 0) + Nz(data.Current("GastosGenerales"), 0)
+            Dim ImporteCoef As Object = Nz(data.Current("ImpPrevVentaA"), 0) + Nz(data.Current("ImpPrevVentaA"), 0) * Nz(data.Current("BeneficioIndustrial"), 0) / 100 + Nz(data.Current("ImpPrevVentaA"), 0) * Nz(data.Current("GastosGenerales"), 0) / 100
             ' Math.Abs makes a CoefBaja of 5 or -5 lower the amount by the same sum, so the
             ' coefficient always reduces and never raises it.
             Dim ImporteA As Double = ImporteBase - ImporteCoef * Math.Abs(Nz(data.Current("CoefBaja"), 0)) / 100
