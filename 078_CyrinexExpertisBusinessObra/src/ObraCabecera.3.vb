@@ -225,7 +225,7 @@ Partial Public Class ObraCabecera
                 ' If none of the supplied rows belongs to this work item, the filter stays empty
                 ' and Select("") returns every material line of the estimated work item.
                 If IdLineasMaterialPadre.Length > 0 Then
-                    sfilter = AdminData.ComposeFilter(New InListFilterItem("IDLineaMaterial", IdLineasMaterialPadre, FilterType.ArrayString))
+                    sfilter = "NOT (" & AdminData.ComposeFilter(New InListFilterItem("IDLineaMaterial", IdLineasMaterialPadre, FilterType.ArrayString)) & ")"
                 End If
                 For Each dr As DataRow In dtMateriales.Select(sfilter)
                     datosL = New datosspGenerarObraMaterial(data, dr, services)
@@ -275,7 +275,7 @@ Partial Public Class ObraCabecera
                     ReDim Preserve IdLineasMODPadre(i)
                     IdLineasMODPadre(i) = dr("IDLineaMOD")
                 Next
-                sfilter = New InListFilterItem("IDLineaMOD", IdLineasMODPadre, FilterType.ArrayString).Compose(New AdoFilterComposer)
+                sfilter = "NOT (" & New InListFilterItem("IDLineaMOD", IdLineasMODPadre, FilterType.ArrayString).Compose(New AdoFilterComposer) & ")"
                 For Each dr2 In dtMOD.Select(sfilter)
                     AdminData.ExecuteNonQuery("sp_GenerarObraMOD", False, data.IDObra, dr2("IDLineaMOD"), data.IDTrabajo, AdminData.GetAutoNumeric, data.IDArticulo, data.IDCContable, data.Facturable, dr2("IDCategoria"), data.UserName)
                 Next
