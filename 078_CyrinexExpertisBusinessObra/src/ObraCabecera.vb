@@ -32,9 +32,11 @@ Partial Public Class ObraCabecera
     If Length(data("IDObra")) > 0 Then
       With BusinessHelper.CreateBusinessObject("OfertaComercialCabecera")
         Dim dtOfertas As DataTable = .Filter(New NumberFilterItem("IDObra", data("IDObra")))
-        ' Only the first offer returned by the filter is unlinked.
+        ' Every offer returned by the filter is unlinked.
         If dtOfertas.Rows.Count > 0 Then
-          dtOfertas.Rows(0).Item("IDObra") = DBNull.Value
+          For Each drOferta As DataRow In dtOfertas.Rows
+            drOferta.Item("IDObra") = DBNull.Value
+          Next
           BusinessHelper.UpdateTable(dtOfertas)
         End If
       End With
