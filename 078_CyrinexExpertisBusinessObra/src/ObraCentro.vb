@@ -113,7 +113,7 @@ Public Class ObraCentro
                 ' first and the start/end check below compares the edited dates.
                 data.Current.Item(data.ColumnName) = data.Value
                 'En este caso se debe validar la fecha inicio inferior a la fecha final
-                If Length(data.Current.Item("FechaFin")) > 0 AndAlso _
+                If Length(data.Current.Item("FechaInicio")) > 0 AndAlso Length(data.Current.Item("FechaFin")) > 0 AndAlso _
                     data.Current.Item("FechaFin") <> Date.MinValue Then
                     If data.Current.Item("FechaInicio") > data.Current.Item("FechaFin") Then ApplicationService.GenerateError("La Fecha Inicial ha de ser menor o igual que la Fecha Final.")
                 End If
