@@ -100,9 +100,9 @@ Public Class ObraCentroControl
                 dtObra = ProcessServer.ExecuteTask(Of DataRow, DataTable)(AddressOf GeneralObras.ComprobarTTerminado, dtTrabajo.Rows(0), services)
 
                 If Not dtObra Is Nothing AndAlso dtObra.Rows.Count > 0 Then
-                    ' The project is taken from the job only when none is set. A project already
-                    ' on the row is kept as it is.
-                    If Length(data.Current("IDObra")) = 0 Then
+                    ' The project is taken from the job when none is set or when it differs from
+                    ' the job's project.
+                    If Length(data.Current("IDObra")) = 0 OrElse data.Current("IDObra") <> dtObra.Rows(0)("IDObra") Then
                         data.Current("IDObra") = dtObra.Rows(0)("IDObra")
                         data.Current("NObra") = dtObra.Rows(0)("NObra")
                     End If
@@ -222,9 +222,10 @@ Public Class ObraCentroControl
                     ' A rate change multiplies by the hours already stored. For example, 2.5 hours
                     ' at a rate of 40 gives 100.
                     data.Current("ImpRealCentroA") = data.Current("HorasRealCentro") * data.Value
+                    ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.RedondeoImportesA, data.Current, services)
                 Else
                     data.Current("ImpRealCentroA") = data.Value * data.Current("TasaRealCentroA")
-                    ' Rounding runs here, after hours change, and not when only the rate changes.
+                    ' Rounding runs here after hours change, as it does when the rate changes.
                     ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.RedondeoImportesA, data.Current, services)
                 End If
 
