@@ -118,6 +118,8 @@ Public Class ObraCertificacionMedicion
                         data.Current.Item("PIPorcOrigen") = (data.Current.Item("PIOrigen") * 100) / QPITotal
                 End Select
             End If
+        Else
+            data.Current.Item(data.ColumnName) = data.Value
         End If
         Dim dblLargo, dblAlto, dblAncho As Double
         ' An empty or zero dimension counts as 1, so QPI 30 with Largo 2 and Alto and Ancho
