@@ -59,8 +59,8 @@ Public Class ObraCoste
                 ' PorcImputado from vFrmObraCostePorcentajeAsignado is the share already assigned
                 ' for this sub-project. A result above 100 raises the error instead of being
                 ' stored.
-                If (dt.Rows(0).Item("PorcImputado") + data.Value - data.Value) <= 100 Then
-                    data.Current.Item("PorcImputado") = dt.Rows(0).Item("PorcImputado") + data.Value - data.Value
+                If (dt.Rows(0).Item("PorcImputado") + data.Value) <= 100 Then
+                    data.Current.Item("PorcImputado") = data.Value
                 Else
                     ApplicationService.GenerateError("No se puede imputar más del 100% del Proyecto.")
                 End If
