@@ -206,7 +206,7 @@ Public Class ObraMOD
         If Length(data.Current("FechaFin")) > 0 AndAlso data.Current("FechaFin") <> Date.MinValue Then
           ' The check runs after the edited date is stored, so whichever date changed is
           ' compared with the other. An empty or Date.MinValue end date skips it.
-          If data.Current("FechaInicio") > data.Current("FechaFin") Then ApplicationService.GenerateError("La Fecha Inicial ha de ser menor o igual que la Fecha Final.")
+          If Length(data.Current("FechaInicio")) > 0 AndAlso data.Current("FechaInicio") > data.Current("FechaFin") Then ApplicationService.GenerateError("La Fecha Inicial ha de ser menor o igual que la Fecha Final.")
         End If
       Else
         ApplicationService.GenerateError("Campo fecha no válido.")
@@ -250,6 +250,7 @@ Public Class ObraMOD
               'Calculo del Precio Venta
               Dim odatosventaA As New GeneralObras.datosCalculoPrecioVenta(Nz(odrhoras!TasaPrevModA, 0), Nz(odrhoras!MargenPrev, 0))
               ProcessServer.ExecuteTask(Of GeneralObras.datosCalculoPrecioVenta)(AddressOf GeneralObras.CalcularPrecioVenta, odatosventaA, services)
+              If Not odatosventaA.Cancel Then odrhoras!PrecioVentaA = odatosventaA.Venta
               odrhoras!ImpPrevModVentaA = Nz(odrhoras!HorasUnidad, 0) * odrhoras!PrecioVentaA
               'Actualiza Precios MOD
               Dim datosAplicar As New GeneralObras.DatosRecalcularImportes(doc, doc.dtMod.TableName, CInt(oDRTrabajos!IDTrabajo))
