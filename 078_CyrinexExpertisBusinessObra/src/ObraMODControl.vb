@@ -363,6 +363,8 @@ Public Class ObraMODControl
             data.Current("DesHora") = DBNull.Value
             data.Current("TasaRealModA") = 0
             data.Current("PrecioVentaA") = 0
+            data.Current("ImpRealModA") = 0
+            ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.RedondeoImportesA, data.Current, services)
         End If
     End Sub
 
@@ -371,6 +373,7 @@ Public Class ObraMODControl
     ''' current one.
     ''' </summary>
     <Task()> Public Shared Sub CambioTarea(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
+        data.Current(data.ColumnName) = data.Value
         If Length(data.Value) > 0 AndAlso Length(data.Current("IDTarea")) > 0 Then
             Dim nTareaInfo = New ObraTarea
             Dim dtTareas As DataTable = nTareaInfo.SelOnPrimaryKey(data.Current("IDTarea"))
