@@ -142,9 +142,9 @@ Public Class ObraMaterial
                 data.Current("IDSubTipoTrabajo") = objTrabajo.IDSubTipoTrabajo
                 data.Current("QPrevTrabajo") = objTrabajo.QPrev
 
-                ' The planned quantity is the job's units times the job's planned quantity,
+                ' The planned quantity is the material's units times the job's planned quantity,
                 ' e.g. 2 × 5 = 10. QPrevTrabajo is kept on the row for later recomputations.
-                data.Current("QPrev") = objTrabajo.QUnidad * objTrabajo.QPrev
+                data.Current("QPrev") = Nz(data.Current("QUnidad"), 0) * objTrabajo.QPrev
             End If
         End If
     End Sub
@@ -558,7 +558,7 @@ Public Class ObraMaterial
                         Dim oVData As New BusinessData
                         oVData("IDCliente") = doc.HeaderRow("IDCliente")
                         oVData("Fecha") = doc.HeaderRow("FechaInicio")
-                        Dim oProp As IPropertyAccessor = New DataRowPropertyAccessor(drTrabajo)
+                        Dim oProp As IPropertyAccessor = New DataRowPropertyAccessor(drMaterial)
                         Dim oDatos As New BusinessRuleData() With {.Current = oProp, .Context = oVData}
                         ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf GeneralObras.GetTarifaCliente, oDatos, services)
                         ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf GeneralObras.GetTarifaCompra, oDatos, services)
