@@ -228,6 +228,7 @@ Public Partial Class ObraMaterialControl
         If Length(data.Value) > 0 AndAlso Not IsDate(data.Value) Then
             ApplicationService.GenerateError("El valor de la fecha no es válido.")
         Else
+            data.Current.Item(data.ColumnName) = data.Value
             ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GetTarifaCosteArticulo, data.Current, services)
             ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf GetTarifaCliente, data, services)
             Dim dataImporte As New GeneralObras.DatosCalcularImporte(data.Current, GeneralObras.enumTipoImporte.enumControl)
