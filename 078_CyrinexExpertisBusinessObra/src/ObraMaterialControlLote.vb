@@ -68,10 +68,10 @@ Public Class ObraMaterialControlLote
 
           ' Added rows have no original version to compare against, so only modified rows are
           ' checked.
-          If data.RowState = DataRowState.Modified Then
+          If data.RowState = DataRowState.Modified AndAlso Length(data("IDMovimientoSalida")) > 0 Then
               ' The movement is corrected only when the quantity actually changed. Edits to
               ' other columns leave the stock untouched.
-              If data("QInterna") <> data("QInterna", DataRowVersion.Original) Then
+              If Not Object.Equals(data("QInterna"), data("QInterna", DataRowVersion.Original)) Then
                   ' A null quantity corrects the movement to 0.
                   Dim sd As New ProcesoStocks.DataActualizarMovimiento(BusinessEnum.enumTipoActualizacion.corregir, CInt(data("IDMovimientoSalida")), CDbl(Nz(data("QInterna"), 0)), True)
                   ProcessServer.ExecuteTask(Of ProcesoStocks.DataActualizarMovimiento, StockUpdateData)(AddressOf ProcesoStocks.ActualizarMovimiento, sd, services)
