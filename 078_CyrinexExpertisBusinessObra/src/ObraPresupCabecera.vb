@@ -242,8 +242,7 @@ Partial Public Class ObraPresupCabecera
                 ((Nz(data.Current("ImpPresupVentaA"), 0) * Nz(data.Current("GastosGenerales"), 0)) / 100) + _
                 ((Nz(data.Current("ImpPresupVentaA"), 0) * Nz(data.Current("BeneficioIndustrial"), 0)) / 100)
 
-            Dim dBase As Double = dtot - (((Nz(data.Current("ImpPresupVentaA"), 0) + Nz(data.Current("BeneficioIndustrial"), 0)) + _
-                +Nz(data.Current("GastosGenerales"), 0)) * Math.Abs(Nz(data.Current("CoefBaja"), 0))) / 100
+            Dim dBase As Double = dtot - (dtot * Math.Abs(Nz(data.Current("CoefBaja"), 0))) / 100
 
             data.Current("Iva") = dBase * dIva
             data.Current("Total") = dBase + data.Current("Iva")
@@ -715,7 +714,7 @@ Partial Public Class ObraPresupCabecera
         If Not data.dtModSeleccionados Is Nothing AndAlso data.dtModSeleccionados.Rows.Count > 0 Then
             Dim dtMOD As DataTable = olPred.AddNew()
             Dim sTemp As String = String.Empty
-            For Each dr As DataRow In data.dtModSeleccionados.Select
+            For Each dr As DataRow In data.dtModSeleccionados.Select("", "IDCategoria")
                 If sTemp <> dr("IDCategoria") Then
                     Dim drNew As DataRow = dtMOD.NewRow
                     drNew.ItemArray = dtPred.Rows(0).ItemArray
@@ -838,7 +837,7 @@ Partial Public Class ObraPresupCabecera
 
             Dim dtcentro As DataTable = olPred.AddNew()
             Dim sTemp As String = String.Empty
-            For Each dr As DataRow In data.dtCentrosSeleccionados.Select
+            For Each dr As DataRow In data.dtCentrosSeleccionados.Select("", "IDCentro")
                 If sTemp <> dr("IDCentro") Then
                     Dim drNew As DataRow = dtcentro.NewRow
                     drNew.ItemArray = dtPred.Rows(0).ItemArray
