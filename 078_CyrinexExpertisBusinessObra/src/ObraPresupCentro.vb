@@ -159,8 +159,8 @@ Public Class ObraPresupCentro
                 If data.ColumnName = "PrecioVentaA" AndAlso Nz(data.Current("TasaPresupCentroA"), 0) = 0 Then
                     data.Current("TasaPresupCentroA") = data.Current("PrecioVentaA")
                 End If
-                data.Current("ImpPresupCentroA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("TasaPresupCentroA")
-                data.Current("ImpPresupCentroVentaA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("PrecioVentaA")
+                data.Current("ImpPresupCentroA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("TasaPresupCentroA"), 0)
+                data.Current("ImpPresupCentroVentaA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("PrecioVentaA"), 0)
                 Dim DType As New Comunes.DatosCalculoMargen(Nz(data.Current("ImpPresupCentroVentaA"), 0), Nz(data.Current("ImpPresupCentroA"), 0))
                 data.Current("MargenPresup") = ProcessServer.ExecuteTask(Of Comunes.DatosCalculoMargen, Double)(AddressOf Comunes.CalcularMargen, DType, services)
                 ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.RedondeoImportesA, data.Current, services)
