@@ -176,7 +176,6 @@ Public Class ObraPresupMOD
             ' The hourly price depends on both the category and the hour type, so it is reloaded
             ' after either changes.
             ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.GetPrecioHoraCategoria, data.Current, services)
-            data.Current(data.ColumnName) = data.Value
         Else
             data.Current("DescCategoria") = System.DBNull.Value
         End If
