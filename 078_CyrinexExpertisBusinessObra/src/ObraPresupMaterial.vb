@@ -312,7 +312,7 @@ Public Class ObraPresupMaterial
                         context("IDCliente") = doc.HeaderRow("IDCliente")
                         context("Fecha") = doc.HeaderRow("FechaPresup")
                         Dim data As New BusinessRuleData
-                        data.Current = New Engine.BE.DataRowPropertyAccessor(r)
+                        data.Current = New Engine.BE.DataRowPropertyAccessor(rPresupMat)
                         data.Context = context
                         ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf GetTarifaCliente, data, services)
                         ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf GetTarifaCompra, data, services)
