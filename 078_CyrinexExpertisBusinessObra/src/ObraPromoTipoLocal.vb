@@ -47,7 +47,7 @@ Public Class ObraPromoTipoLocal
     <Task()> Private Shared Sub CambioPrecios(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         data.Current(data.ColumnName) = data.Value
         If IsNumeric(data.Current(data.ColumnName)) Then
-            data.Current("ImpVentaA") = data.Current("PrecioViviendaA") + data.Current("PrecioGarajeA") + data.Current("PrecioTrasteroA")
+            data.Current("ImpVentaA") = Nz(data.Current("PrecioViviendaA"), 0) + Nz(data.Current("PrecioGarajeA"), 0) + Nz(data.Current("PrecioTrasteroA"), 0)
 
             data.Current("TotalLocales") = data.Current("ImpVentaA") * Nz(data.Current("QConstruida"), 0)
 
