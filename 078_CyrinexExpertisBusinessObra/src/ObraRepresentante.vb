@@ -330,7 +330,7 @@ Public Class ObraRepresentante
     End If
 
     Dim dt As DataTable = New ObraRepresentante().Filter(oFilter)
-    If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
+    If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 AndAlso (dt.Rows.Count > 1 OrElse dt.Rows(0)("IDObraRepresentante").ToString() <> data("IDObraRepresentante").ToString()) Then
       Dim stra As String = "La combinación de Tipo, Familia y SubFamilia ya existe para el Representante '{0}'."
       ApplicationService.GenerateError(stra, data("IDRepresentante"))
     End If
