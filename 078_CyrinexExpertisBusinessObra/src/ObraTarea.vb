@@ -87,7 +87,7 @@ Public Class ObraTarea
                 data.Current(data.ColumnName) = data.Value
                 ' A null Precio counts as 0. For example, Precio 25 and HorasPrev 4 give an
                 ' Importe of 100.
-                data.Current("Importe") = Nz(data.Current("Precio"), 0) * data.Current("HorasPrev")
+                data.Current("Importe") = Nz(data.Current("Precio"), 0) * Nz(data.Current("HorasPrev"), 0)
             Else
                 ApplicationService.GenerateError("Campo no numérico.")
             End If
@@ -156,12 +156,12 @@ Public Class ObraTarea
             Dim maxSec As Integer
             oFilter = New Filter
             ' The bound includes 1000, so any unsequenced task still pending makes the maximum
-            ' 1000.
-            oFilter.Add(New NumberFilterItem("Secuencia", FilterOperator.LessThanOrEqual, 1000))
+            ' at least 1000.
+            oFilter.Add(New NumberFilterItem("Secuencia", FilterOperator.GreaterThanOrEqual, 1000))
             oFilter.Add(New StringFilterItem("IDOperario", IDOperario))
             dtObraTar = oObraTar.Filter(oFilter, Nothing, "Max(Secuencia) AS Max")
             If Not IsNothing(dtObraTar) AndAlso dtObraTar.Rows.Count > 0 Then
-                maxSec = dtObraTar.Rows(0)("Max")
+                maxSec = Nz(dtObraTar.Rows(0)("Max"), 0)
             End If
 
             ' Secuenciar las tareas
