@@ -59,7 +59,7 @@ Public Class ObraTarifaAlquiler
     <Task()> Public Shared Sub ReordenarTarifa(ByVal data As DataRow, ByVal services As ServiceProvider)
         Dim lngOrden As Integer = Nz(data("Orden"), 0)
 
-        If data("Orden") > 0 Then data("Orden") = 0
+        If lngOrden > 0 Then data("Orden") = 0
         If lngOrden <> 0 Then
             ProcessServer.ExecuteTask(Of DataRow)(AddressOf ProcesoAlquiler.ReordenarTarifa, data, services)
         End If
@@ -74,8 +74,8 @@ Public Class ObraTarifaAlquiler
 
     <Task()> Public Shared Sub ValidaDatos(ByVal data As DataRow, ByVal services As ServiceProvider)
         Dim intResta As Integer = 0
-        ' An edited row is already stored, so one matching row is tolerated for it. A new row
-        ' fails on the first match.
+        ' An edited row is already stored; the searches below leave the row itself out, so any
+        ' match is another line.
         If data.RowState = DataRowState.Modified Then intResta = 1
 
 
@@ -115,11 +115,11 @@ Public Class ObraTarifaAlquiler
                 objFilter.Add(New NumberFilterItem("Tipo", otaTipo.Seguros))
                 objFilter.Add(New NumberFilterItem("IDObra", data("IDObra")))
                 If Length(data("IDObraTarifaAlquiler")) > 0 Then
-                    objFilter.Add(New NumberFilterItem("IDObraTarifaAlquiler", data("IDObraTarifaAlquiler")))
+                    objFilter.Add(New NumberFilterItem("IDObraTarifaAlquiler", FilterOperator.NotEqual, data("IDObraTarifaAlquiler")))
                 End If
                 Dim tbDtos As DataTable = New ObraTarifaAlquiler().Filter(objFilter)
 
-                If Not IsNothing(tbDtos) AndAlso tbDtos.Rows.Count > intResta Then
+                If Not IsNothing(tbDtos) AndAlso tbDtos.Rows.Count > 0 Then
                     ApplicationService.GenerateError("Esta línea de Seguros ya existe en las Condiciones de Alquiler.")
                 End If
 
@@ -161,11 +161,11 @@ Public Class ObraTarifaAlquiler
                 objFilter.Add(New NumberFilterItem("Tipo", otaTipo.ExcesosContadores))
                 objFilter.Add(New NumberFilterItem("IDObra", data("IDObra")))
                 If Length(data("IDObraTarifaAlquiler")) > 0 Then
-                    objFilter.Add(New NumberFilterItem("IDObraTarifaAlquiler", data("IDObraTarifaAlquiler")))
+                    objFilter.Add(New NumberFilterItem("IDObraTarifaAlquiler", FilterOperator.NotEqual, data("IDObraTarifaAlquiler")))
                 End If
                 Dim tbDtos As DataTable = New ObraTarifaAlquiler().Filter(objFilter)
 
-                If Not IsNothing(tbDtos) AndAlso tbDtos.Rows.Count > intResta Then
+                If Not IsNothing(tbDtos) AndAlso tbDtos.Rows.Count > 0 Then
                     ApplicationService.GenerateError("Esta línea de Exceso de Contadores ya existe en las Condiciones de Alquiler.")
                 End If
 
