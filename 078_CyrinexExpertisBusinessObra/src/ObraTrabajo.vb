@@ -382,7 +382,7 @@ Public Class ObraTrabajo
 
                 ' --------- IMPORTES DE COMPRA Y VENTA
 
-                data.Current("ImpPrevQTrabajoVentaA") = data.Current("ImpPrevTrabajoVentaA") * data.Current("QPrev")
+                data.Current("ImpPrevQTrabajoVentaA") = Nz(data.Current("ImpPrevTrabajoVentaA"), 0) * Nz(data.Current("QPrev"), 0)
 
                 ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.RedondeoImportesA, data.Current, services)
             Else
@@ -872,9 +872,8 @@ Public Class ObraTrabajo
                         ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datos, services)
                         ' Importamos los conceptos de los trabajos
                         If data.info.TratarMateriales OrElse data.info.TratarMOD OrElse data.info.TratarCentros OrElse data.info.TratarGastos OrElse data.info.TratarVarios Then
-                            ' The copy reads from the first client job of the table, whichever row
-                            ' the loop is on.
-                            Dim datoscopia As New dataCopiaConceptoObra(dtOrigen.Rows(0)("IDObra"), dtOrigen.Rows(0)("IDTrabajo"), dtTrabajoCliente.Rows(0)("IDTrabajo"), False)
+                            ' The concepts of the client job the loop is on are copied into the control job.
+                            Dim datoscopia As New dataCopiaConceptoObra(dtOrigen.Rows(0)("IDObra"), rw("IDTrabajo"), dtOrigen.Rows(0)("IDTrabajo"), False)
                             If data.info.TratarMateriales Then
                                 ProcessServer.ExecuteTask(Of dataCopiaConceptoObra)(AddressOf ObraCabecera.CopiarMateriales, datoscopia, services)
                                 datos.EntityName = GetType(ObraMaterial).Name
@@ -1209,6 +1208,7 @@ Public Class ObraTrabajo
     ''' is doc.QPrev, both set by the caller before each call.
     ''' </summary>
     <Task()> Public Shared Sub RecalcularQTrabajosRcs(ByVal doc As DocumentoObra, ByVal services As ServiceProvider)
+        Dim QPrevPadre As Double = doc.QPrev
         For Each dr As DataRow In doc.dtTrabajos.Select(Nothing, "Nivel", DataViewRowState.ModifiedOriginal Or DataViewRowState.Added)
             Dim fltPadre As New Filter
             fltPadre.Add(New NumberFilterItem("IDTrabajoPadre", FilterOperator.Equal, doc.IDTrabajoPadre))
@@ -1216,12 +1216,12 @@ Public Class ObraTrabajo
             Dim sFilter As String = fltPadre.Compose(New AdoFilterComposer)
             For Each drFilles As DataRow In doc.dtTrabajos.Select(sFilter)
                 If drFilles("Nivel") > dr("Nivel") Then
-                    drFilles("QPrev") = drFilles("QUnidad") * doc.QPrev
+                    drFilles("QPrev") = drFilles("QUnidad") * QPrevPadre
                     drFilles = New ObraTrabajo().ApplyBusinessRule("QPrev", drFilles("QPrev"), drFilles, Nothing)
                     Dim datosImportes As New GeneralObras.DatosRecalcularImportes(doc, doc.dtTrabajos.TableName, drFilles("IDTrabajo"))
                     ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datosImportes, services)
                     doc.IDTrabajoPadre = drFilles("IDTrabajo")
-                    doc.QPresup = drFilles("QPrev")
+                    doc.QPrev = drFilles("QPrev")
                     ProcessServer.ExecuteTask(Of DocumentoObra)(AddressOf RecalcularQTrabajosRcs, doc, services)
                 End If
             Next
