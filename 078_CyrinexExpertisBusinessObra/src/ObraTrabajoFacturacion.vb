@@ -331,10 +331,11 @@ Partial Public Class ObraTrabajoFacturacion
         ' the amount keeps the previous value.
         If Length(data.Value) > 0 Then
             data.Current(data.ColumnName) = data.Value
-            ' The new amount becomes the unit price and is recalculated against QInterna. For
+            ' The new amount divided by QInterna becomes the unit price and is recalculated against QInterna. For
             ' example, 500 with QInterna 1 stays 500. IDTipoIVA is also routed here, so a tax
-            ' change also resets PrecioVtoA to the current ImpVencimientoA.
+            ' change also resets PrecioVtoA to the current ImpVencimientoA per unit.
             data.Current("PrecioVtoA") = data.Current("ImpVencimientoA")
+            If Nz(data.Current("QInterna"), 0) <> 0 Then data.Current("PrecioVtoA") = data.Current("ImpVencimientoA") / data.Current("QInterna")
             ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf CalcularImporte, data, services)
         End If
 
@@ -710,18 +711,20 @@ Partial Public Class ObraTrabajoFacturacion
             Dim oFilter As Filter
             Dim IdClienteBanco As Integer
             AdminData.BeginTx()
-            ' Rows are read in IDTrabajo order so that rows of the same work come one after
+            ' Rows are read in IDTrabajo and IDObra order so that rows of the same work come one after
             ' another. Rows after the first of a work reuse the IDVto of the entry created for
             ' that work, so they all point to one due entry.
-            For Each rowOBC In data.dt.Select("", "IDTrabajo")
+            For Each rowOBC In data.dt.Select("", "IDTrabajo, IDObra")
 
                 dtBorrado = obj.SelOnPrimaryKey(rowOBC("IDLineaMODControl"))
                 rowNew = Nothing
 
-                ' One due entry is created per work. Rows with no work share the key -1 and
-                ' are billed at project level.
-                If Not dicTrabajos.ContainsKey(Nz(rowOBC("IDTrabajo"), -1)) Then
-                    dicTrabajos.Add(Nz(rowOBC("IDTrabajo"), -1), Nz(rowOBC("IDTrabajo"), -1))
+                ' One due entry is created per work. Rows with no work are keyed by their
+                ' negated IDObra and are billed at project level.
+                Dim ClaveTrabajo As Integer = Nz(rowOBC("IDTrabajo"), -1)
+                If ClaveTrabajo = -1 Then ClaveTrabajo = -CInt(rowOBC("IDObra"))
+                If Not dicTrabajos.ContainsKey(ClaveTrabajo) Then
+                    dicTrabajos.Add(ClaveTrabajo, ClaveTrabajo)
                     rowNew = dtNew.NewRow
                     IDVto = AdminData.GetAutoNumeric
                     rowNew("IDVencimiento") = IDVto
@@ -847,13 +850,15 @@ Partial Public Class ObraTrabajoFacturacion
             Dim ImpGastoFact As Double
 
             AdminData.BeginTx()
-            For Each rowOBC In data.dt.Select("", "IDTrabajo")
+            For Each rowOBC In data.dt.Select("", "IDTrabajo, IDObra")
                 dtBorrado = obj.SelOnPrimaryKey(rowOBC("IDLineaGastoControl"))
                 rowNew = Nothing
 
-                If Not dicTrabajos.ContainsKey(Nz(rowOBC("IDTrabajo"), -1)) Then
+                Dim ClaveTrabajo As Integer = Nz(rowOBC("IDTrabajo"), -1)
+                If ClaveTrabajo = -1 Then ClaveTrabajo = -CInt(rowOBC("IDObra"))
+                If Not dicTrabajos.ContainsKey(ClaveTrabajo) Then
 
-                    dicTrabajos.Add(CInt(rowOBC("IDTrabajo")), CInt(rowOBC("IDTrabajo")))
+                    dicTrabajos.Add(ClaveTrabajo, ClaveTrabajo)
                     rowNew = dtNew.NewRow
                     IDVto = AdminData.GetAutoNumeric
                     rowNew("IDVencimiento") = IDVto
@@ -1171,6 +1176,7 @@ Partial Public Class ObraTrabajoFacturacion
             ' example, Importe 100 × CambioA 1.1 gives 110.00.
             rowNew("ImpVencimientoA") = xRound(rowOBC("Importe") * rowNew("CambioA"), mon.NDecimalesImporte)
 
+            PorceImpuesto = 0
             If Length(rowNew("IdTIpoIva")) > 0 Then
                 Dim cache As EntityInfoCache(Of TipoIvaInfo) = services.GetService(Of EntityInfoCache(Of TipoIvaInfo))
                 Dim infoTipoIva As TipoIvaInfo = cache.GetEntity(rowNew("IDTipoIva"))
@@ -1280,7 +1286,7 @@ Partial Public Class ObraTrabajoFacturacion
                     ' A line creates a due entry only if its IdMntoOTControl is not in the
                     ' comma-separated list of grouped lines. Every line that does create an
                     ' entry gets its own IDVencimiento.
-                    If InStr(strIDMtoOTLinea, rowControles("IdMntoOTControl"), CompareMethod.Text) = 0 Then
+                    If InStr("," & strIDMtoOTLinea & ",", "," & rowControles("IdMntoOTControl") & ",", CompareMethod.Text) = 0 Then
                         Dim rowNew As DataRow = dtNew.NewRow
                         IDVto = AdminData.GetAutoNumeric
                         rowNew("IDVencimiento") = IDVto
