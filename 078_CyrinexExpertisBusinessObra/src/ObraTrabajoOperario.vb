@@ -50,7 +50,7 @@ Public Class ObraTrabajoOperario
             If Not dtof Is Nothing AndAlso dtof.Rows.Count > 0 Then
                 ' Deleting an assignment gives its planned hours back to the worker's project
                 ' total: 120 - 40 leaves 80. Only the first matching ObraOperario row is adjusted.
-                dtof.Rows(0).Item("HorasPrev") = dtof.Rows(0).Item("HorasPrev") - data("HorasPrev")
+                dtof.Rows(0).Item("HorasPrev") = Nz(dtof.Rows(0).Item("HorasPrev"), 0) - Nz(data("HorasPrev"), 0)
                 UpdateTable(dtof)
             End If
         End If
@@ -113,14 +113,14 @@ Public Class ObraTrabajoOperario
                 Dim horasPrev As Double
                 ' Rows whose table lacks HorasPrevMod, or with no positive value, leave the slot's
                 ' hours unchanged but still save it.
-                If dr.Table.Columns.Contains("HorasPrevMod") AndAlso dr("HorasPrevMod") > 0 Then
+                If dr.Table.Columns.Contains("HorasPrevMod") AndAlso Nz(dr("HorasPrevMod"), 0) > 0 Then
                     ' A new positive HorasPrevMod adds its full value to the slot, since
                     ' subtracting the negative adds it.
                     horasPrev = -dr("HorasPrevMod")
                     If dr.RowState = DataRowState.Modified AndAlso Nz(dr("HorasPrevMod"), 0) <> Nz(dr("HorasPrevMod", DataRowVersion.Original), 0) Then
                         ' On an edit only the difference applies: original 10 and new 15 give -5,
                         ' so the slot gains 5 hours.
-                        horasPrev = dr("HorasPrevMod", DataRowVersion.Original) - dr("HorasPrevMod")
+                        horasPrev = Nz(dr("HorasPrevMod", DataRowVersion.Original), 0) - dr("HorasPrevMod")
                     End If
                     dtObraTrabajoOperario.Rows(0)("HorasPrev") = Nz(dtObraTrabajoOperario.Rows(0)("HorasPrev"), 0) - horasPrev
                 End If
