@@ -205,7 +205,7 @@ Public Class ObraTrabajoPresup
                 objMargen = New Comunes.DatosCalculoMargen(Nz(data.Current("ImpPresupTrabajoVentaA"), 0), Nz(data.Current("ImpPresupTrabajoA"), 0))
                 data.Current("MargenTrabajo") = ProcessServer.ExecuteTask(Of Comunes.DatosCalculoMargen, Double)(AddressOf Comunes.CalcularMargen, objMargen, services)
 
-                data.Current("ImpPresupQTrabajoVentaA") = data.Current("ImpPresupTrabajoVentaA") * data.Current("QPresup")
+                data.Current("ImpPresupQTrabajoVentaA") = Nz(data.Current("ImpPresupTrabajoVentaA"), 0) * Nz(data.Current("QPresup"), 0)
                 'Calcula los importes adicionales
                 ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf GeneralObras.RedondeoImportesA, data.Current, services)
 
@@ -339,6 +339,7 @@ Public Class ObraTrabajoPresup
                 data.Context("Borrar") = False
                 objTrabajo = New ObraTrabajoPresup
                 objTrabajo.ApplyBusinessRule("IdTipoTrabajo", data.Current("IdTipoTrabajo"), data.Current, data.Context)
+                data.Current("SubSubTipoTrabajo") = data.Value
                 data.Context("Borrar") = True
             End If
 
@@ -447,6 +448,7 @@ Public Class ObraTrabajoPresup
         Dim oFilter As Filter
         Dim strFiltro As String
         Dim rTrabajo As DataRow
+        Dim QPresupPadre As Double = doc.QPresup
 
         For Each rTrabajoPadre In doc.dtTrabajos.Select(Nothing, "Nivel", DataViewRowState.ModifiedOriginal Or DataViewRowState.Added)
             'buscar los hijos directos del padre
@@ -457,9 +459,9 @@ Public Class ObraTrabajoPresup
             For Each rTrabajo In doc.dtTrabajos.Select(strFiltro)
                 'En el caso que sea un hijo actualizarle las cantidades del padre
                 If rTrabajo("Nivel") > rTrabajoPadre("Nivel") Then
-                    ' The quantity comes from doc.QPresup, which is the quantity of the work
-                    ' item recorded in doc.IDTrabajoPadre.
-                    rTrabajo("QPresup") = rTrabajo("QUnidad") * doc.QPresup
+                    ' The quantity comes from doc.QPresup as it was on entry, which is the
+                    ' quantity of the work item recorded in doc.IDTrabajoPadre.
+                    rTrabajo("QPresup") = rTrabajo("QUnidad") * QPresupPadre
                     'recalcularle el trabajo
                     rTrabajo = New ObraTrabajoPresup().ApplyBusinessRule("QPresup", rTrabajo("QPresup"), rTrabajo, Nothing)
                     'recalcular trabajo concepto
