@@ -88,10 +88,12 @@ Public Class ObraTrabajoTipoFacturacion
     '----------------------------------------------------------
     <Task()> Public Shared Sub CambioEfectosSinPeriodificacion(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         Dim nTotalImporteCadencia As Double
-        If IsNumeric(data.Value) Then
+        Dim nEfectos As Object = data.Value
+        If data.ColumnName <> "NumEfectos" Then nEfectos = Nz(data.Current("NumEfectos"), 0)
+        If IsNumeric(nEfectos) Then
 
             ' A count of 0 becomes 1 so the division below is never by zero.
-            If data.Value = 0 Then data.Value = 1
+            If nEfectos = 0 Then nEfectos = 1
 
             ' Without a positive job total there is nothing to spread, and the amount is 0.
             If data.Context.ContainsKey("ImpTrabajoA") AndAlso data.Context("ImpTrabajoA") > 0 Then
@@ -100,7 +102,7 @@ Public Class ObraTrabajoTipoFacturacion
                 ' For a job of 1000 with other schedules at 2 x 300 = 600, 4 installments give 100
                 ' each. Math.Abs keeps the amount positive when the others exceed the total.
                 data.Current("ImporteA") = xRound( _
-                    Math.Abs(data.Context("ImpTrabajoA") - nTotalImporteCadencia) / data.Value, _
+                    Math.Abs(data.Context("ImpTrabajoA") - nTotalImporteCadencia) / nEfectos, _
                         ProcessServer.ExecuteTask(Of Date, MonedaInfo)(AddressOf Moneda.MonedaA, CDate(Nothing), services).NDecimalesImporte)
             Else
                 data.Current("ImporteA") = 0
