@@ -189,9 +189,11 @@ Public Class ObraVariosControl
     End Function
 
     <Task()> Public Shared Sub CambioVarios(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
+        data.Current(data.ColumnName) = data.Value
         If Length(data.Value) > 0 Then
             Dim dr As DataRow = New Varios().GetItemRow(data.Value)
             data.Current("DescVarios") = dr("DescVarios")
+            data.Current("IDLineaVarios") = DBNull.Value
             data.Current = ProcessServer.ExecuteTask(Of IPropertyAccessor, IPropertyAccessor)(AddressOf ComprobarLineasVarios, data.Current, services)
         Else
             ' An empty cost item clears its description and the budget line.
@@ -201,8 +203,9 @@ Public Class ObraVariosControl
     End Sub
 
     <Task()> Public Shared Sub CambioImporte(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
-        ' Only checks the value. This rule never writes it into the row.
+        ' Checks the value before writing it into the row.
         If Not IsNumeric(data.Value) Then ApplicationService.GenerateError("Campo no numérico.")
+        data.Current(data.ColumnName) = data.Value
     End Sub
 
 #End Region
