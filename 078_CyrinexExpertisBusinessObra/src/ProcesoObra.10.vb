@@ -33,6 +33,7 @@ Partial Public Class ProcesoObra
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             Dim hasChangesRow As Boolean
             For Each r As DataRow In doc.dtCertificacionMedicion.Select(Nothing, Nothing, DataViewRowState.ModifiedOriginal Or DataViewRowState.Added Or DataViewRowState.Deleted)
+                hasChangesRow = False
 
                 If r.RowState = DataRowState.Added Then
                     ' An added line counts as a change only when its Total is non-zero. A null
@@ -112,7 +113,7 @@ Partial Public Class ProcesoObra
                 ProcessServer.ExecuteTask(Of DataDocRow)(AddressOf ComprobarTotal, drd, services)
                 ' Percentages are passed down to child lines only when the work is certified
                 ' by chapters.
-                If doc.TipoCertificacionObra = enumTipoCertificacionCabecera.PorCapitulos Then
+                If doc.TipoCertificacionObra = enumTipoCertificacionCabecera.PorCapitulos AndAlso r.RowState <> DataRowState.Deleted Then
                     ProcessServer.ExecuteTask(Of DataDocRow)(AddressOf ActualizarCertificacionPorCapitulos, drd, services)
                 End If
             Next
@@ -199,7 +200,7 @@ Partial Public Class ProcesoObra
                         oBE("IDTipoCertificacion") = data.Row("TipoCertificacion")
                         oCertificacionTrabajo.ApplyBusinessRule("PIPorcOrigen", dtHijos.Rows(0)("PIPorcOrigen"), dtHijos.Rows(0), oBE)
 
-                        datosTrbs = New DataDocRow(data.Doc, rowTrb)
+                        datosTrbs = New DataDocRow(data.Doc, dtHijos.Rows(0))
                         ProcessServer.ExecuteTask(Of DataDocRow)(AddressOf ComprobarTotal, datosTrbs, services)
 
                         ' Each child line is saved straight away, one at a time, apart from
