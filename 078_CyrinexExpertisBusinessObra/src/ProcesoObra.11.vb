@@ -24,7 +24,9 @@ Partial Public Class ProcesoObra
             ' rather than the GetChanges copy, so each row still carries both its original and
             ' current versions.
             For Each drMCAdd In doc.dtModControl.Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.Deleted Or DataViewRowState.ModifiedOriginal)
-                If Length(drMCAdd("IDTrabajo")) > 0 AndAlso Length(drMCAdd("IDOficio")) > 0 Then
+                Dim ver As DataRowVersion = DataRowVersion.Current
+                If drMCAdd.RowState = DataRowState.Deleted Then ver = DataRowVersion.Original
+                If Length(drMCAdd("IDTrabajo", ver)) > 0 AndAlso Length(drMCAdd("IDOficio", ver)) > 0 Then
                     'SI HAY UN TRABAJO ACTUALIZAMOS LAS TABLAS CORRESPONDIENTES
                     Dim HR As Double = 0
                     ' HR is the hours the entry had before this change, and it is subtracted
@@ -34,11 +36,11 @@ Partial Public Class ProcesoObra
                     'Obtenemos la tabla del trabajo para actualizar las horas
                     Dim dtTrabajo As DataTable
                     Dim fltTrabajo As New Filter
-                    fltTrabajo.Add(New NumberFilterItem("IDObra", drMCAdd("IDObra")))
-                    fltTrabajo.Add(New StringFilterItem("IDOficio", drMCAdd("IDOficio")))
-                    fltTrabajo.Add(New NumberFilterItem("IDTrabajo", drMCAdd("IDTrabajo")))
-                    If Length(drMCAdd("IDOperario")) > 0 Then
-                        fltTrabajo.Add(New StringFilterItem("IDOperario", drMCAdd("IDOperario")))
+                    fltTrabajo.Add(New NumberFilterItem("IDObra", drMCAdd("IDObra", ver)))
+                    fltTrabajo.Add(New StringFilterItem("IDOficio", drMCAdd("IDOficio", ver)))
+                    fltTrabajo.Add(New NumberFilterItem("IDTrabajo", drMCAdd("IDTrabajo", ver)))
+                    If Length(drMCAdd("IDOperario", ver)) > 0 Then
+                        fltTrabajo.Add(New StringFilterItem("IDOperario", drMCAdd("IDOperario", ver)))
                     End If
                     ' The lookup falls back three times: project, trade, job and worker first;
                     ' then project, trade and job for any worker; then project, worker and job
@@ -48,26 +50,26 @@ Partial Public Class ProcesoObra
                     If Not dtTrabajo Is Nothing AndAlso dtTrabajo.Rows.Count > 0 Then
                         ' The applied delta is new hours minus old. For example, HorasReal 10
                         ' with an entry edited from 3 to 5 gives 12.
-                        dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") + drMCAdd("HorasRealMod") - HR
+                        dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") + drMCAdd("HorasRealMod", ver) - HR
                     Else
                         'Si no tenemos el trabajo es por que no hay operario asignado
                         fltTrabajo.Clear()
-                        fltTrabajo.Add(New NumberFilterItem("IDObra", drMCAdd("IDObra")))
-                        fltTrabajo.Add(New StringFilterItem("IDOficio", drMCAdd("IDOficio")))
-                        fltTrabajo.Add(New NumberFilterItem("IDTrabajo", drMCAdd("IDTrabajo")))
+                        fltTrabajo.Add(New NumberFilterItem("IDObra", drMCAdd("IDObra", ver)))
+                        fltTrabajo.Add(New StringFilterItem("IDOficio", drMCAdd("IDOficio", ver)))
+                        fltTrabajo.Add(New NumberFilterItem("IDTrabajo", drMCAdd("IDTrabajo", ver)))
                         dtTrabajo = dOTO.Filter(fltTrabajo)
                         If Not dtTrabajo Is Nothing AndAlso dtTrabajo.Rows.Count > 0 Then
-                            dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") + Nz(drMCAdd("HorasRealMod"), Nothing) - HR
+                            dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") + Nz(drMCAdd("HorasRealMod", ver), Nothing) - HR
                         Else
                             'Si tenemos operario sea el que sea
-                            If Length(drMCAdd("IDOperario")) > 0 Then
+                            If Length(drMCAdd("IDOperario", ver)) > 0 Then
                                 fltTrabajo.Clear()
-                                fltTrabajo.Add(New NumberFilterItem("IDObra", drMCAdd("IDObra")))
-                                fltTrabajo.Add(New StringFilterItem("IDOperario", drMCAdd("IDOperario")))
-                                fltTrabajo.Add(New NumberFilterItem("IDTrabajo", drMCAdd("IDTrabajo")))
+                                fltTrabajo.Add(New NumberFilterItem("IDObra", drMCAdd("IDObra", ver)))
+                                fltTrabajo.Add(New StringFilterItem("IDOperario", drMCAdd("IDOperario", ver)))
+                                fltTrabajo.Add(New NumberFilterItem("IDTrabajo", drMCAdd("IDTrabajo", ver)))
                                 dtTrabajo = dOTO.Filter(fltTrabajo)
                                 If Not dtTrabajo Is Nothing AndAlso dtTrabajo.Rows.Count > 0 Then
-                                    dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") + drMCAdd("HorasRealMod") - HR
+                                    dtTrabajo.Rows(0)("HorasReal") = dtTrabajo.Rows(0)("HorasReal") + drMCAdd("HorasRealMod", ver) - HR
                                 End If
                             End If
                         End If
