@@ -166,7 +166,7 @@ Partial Public Class ProcesoObra
 
         ProcessServer.ExecuteTask(Of DataRow)(AddressOf AsignarIDTrabajo, drTrab, services)
         ProcessServer.ExecuteTask(Of DataRow)(AddressOf AsignarCodTrabajo, drTrab, services)
-        doc.RecalcularSecuenciaTrabajos = ProcessServer.ExecuteTask(Of DataRow, Boolean)(AddressOf RecalculoSecuencia, drTrab, services)
+        If Not doc.RecalcularSecuenciaTrabajos Then doc.RecalcularSecuenciaTrabajos = ProcessServer.ExecuteTask(Of DataRow, Boolean)(AddressOf RecalculoSecuencia, drTrab, services)
 
         Dim _dr As New General.DataDocRow(doc, drTrab)
         ' This needs the document as well as the row, because the billing item rule reads
@@ -212,7 +212,11 @@ Partial Public Class ProcesoObra
           ' value is drawn from it.
           Dim datosDefault As New General.Contador.DatosDefaultCounterValue(data, GetType(ObraTrabajo).Name, "CodTrabajo")
           ProcessServer.ExecuteTask(Of General.Contador.DatosDefaultCounterValue)(AddressOf General.Contador.LoadDefaultCounterValue, datosDefault, services)
-          data("CodTrabajo") = ProcessServer.ExecuteTask(Of String, String)(AddressOf General.Contador.CounterValueID, data("IDContador"), services)
+          If Length(data("IDContador")) > 0 Then
+            data("CodTrabajo") = ProcessServer.ExecuteTask(Of String, String)(AddressOf General.Contador.CounterValueID, data("IDContador"), services)
+          Else
+            ApplicationService.GenerateError("No existe un contador predeterminado, por favor, indique Contador.")
+          End If
         End If
       End If
     End If
