@@ -84,7 +84,7 @@ Partial Public Class ProcesoObra
         ' Only a row that already existed and whose billing type changed passes the change
         ' down. New rows are skipped. Because Option Compare Text is on, a change in letter
         ' case alone is not counted as a change.
-        If data.RowState = DataRowState.Modified AndAlso data("TipoFacturacion") <> data("TipoFacturacion", DataRowVersion.Original) Then
+        If data.RowState = DataRowState.Modified AndAlso data("TipoFacturacion").ToString() <> data("TipoFacturacion", DataRowVersion.Original).ToString() Then
 
             ' The same object is reused for every entity type. Only Entidad is switched
             ' between calls, and the child jobs go last.
@@ -244,8 +244,8 @@ Partial Public Class ProcesoObra
         Else
             ' When NoAcumular is set, the planned amounts are kept as entered and act as unit
             ' values. For example, ImpPrevTrabajoA 12.5 and QPrev 4 give ImpPrevQTrabajoA 50.
-            data("ImpPrevQTrabajoA") = Nz(data("ImpPrevTrabajoA"), 0) * data("QPrev")
-            data("ImpPrevQTrabajoVentaA") = Nz(data("ImpPrevTrabajoVentaA"), 0) * data("QPrev")
+            data("ImpPrevQTrabajoA") = Nz(data("ImpPrevTrabajoA"), 0) * Nz(data("QPrev"), 0)
+            data("ImpPrevQTrabajoVentaA") = Nz(data("ImpPrevTrabajoVentaA"), 0) * Nz(data("QPrev"), 0)
 
         End If
 
@@ -255,7 +255,7 @@ Partial Public Class ProcesoObra
         'Si el importe Facturado se determina de forma automática, se calcula en función de los importes aprobados
         If data.RowState = DataRowState.Modified Then
 
-            If data("TipoFacturacion") = enumotTipoFacturacion.enumotImpAutomatico Then
+            If Length(data("TipoFacturacion")) > 0 AndAlso data("TipoFacturacion") = enumotTipoFacturacion.enumotImpAutomatico Then
 
 
                 ' For automatic billing, the invoiced total is rebuilt only when one of its
