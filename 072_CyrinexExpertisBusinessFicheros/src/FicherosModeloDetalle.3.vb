@@ -257,11 +257,13 @@ Partial Public Class FicherosModeloDetalle
                 If Not dt Is Nothing AndAlso Not dt.Rows.Count <= 0 Then
 
                     'visualizar el cuerpo de la tabla solamente en bucles recordset y bucles tabla SQL
+                    Dim XNodoRecordset As XmlElement = Nothing
                     If data.Dr("Tipo") = enumtbTipoDeclaracion.BucleRecordset Then
                         ' A recordset loop gets one element for the whole result, and every row's
                         ' children go into it. The other loops get one element per row instead.
                         Dim XNodoHijo As XmlElement
                         XNodoHijo = data.XMLDoc.CreateElement(data.Dr("NombreCampo"))
+                        XNodoRecordset = XNodoHijo
                         data.XNodo.AppendChild(XNodoHijo)
                     End If
 
@@ -269,7 +271,7 @@ Partial Public Class FicherosModeloDetalle
                     For Each drP In dt.Select
                         ' With an empty NombreCampo no per-row element is made, and the children
                         ' attach to whatever is currently the last child of XNodo.
-                        Dim XNodoHijo As XmlElement
+                        Dim XNodoHijo As XmlElement = Nothing
                         'crear elemento XML solo para los detalles de las filas
                         If Length(data.Dr("NombreCampo")) > 0 And Not data.Dr("Tipo") = enumtbTipoDeclaracion.BucleRecordset Then
                             XNodoHijo = data.XMLDoc.CreateElement(data.Dr("NombreCampo"))
@@ -315,13 +317,16 @@ Partial Public Class FicherosModeloDetalle
 
                         ' InnerText joins the text of all descendants, so with OcultarConNulos a
                         ' row element whose nested fields all came out empty is removed.
-                        If CBool(data.Dr("OcultarConNulos")) AndAlso Length(data.XNodo.LastChild.InnerText) = 0 Then
-                            data.XNodo.RemoveChild(data.XNodo.LastChild)
-                        ElseIf CBool(data.Dr("OcultarConNulos")) AndAlso Not data.XNodo.LastChild.HasChildNodes Then
-                            data.XNodo.RemoveChild(data.XNodo.LastChild)
+                        If CBool(data.Dr("OcultarConNulos")) AndAlso Not XNodoHijo Is Nothing AndAlso Length(XNodoHijo.InnerText) = 0 Then
+                            data.XNodo.RemoveChild(XNodoHijo)
+                        ElseIf CBool(data.Dr("OcultarConNulos")) AndAlso Not XNodoHijo Is Nothing AndAlso Not XNodoHijo.HasChildNodes Then
+                            data.XNodo.RemoveChild(XNodoHijo)
                         End If
 
                     Next
+                    If CBool(data.Dr("OcultarConNulos")) AndAlso Not XNodoRecordset Is Nothing AndAlso Length(XNodoRecordset.InnerText) = 0 Then
+                        data.XNodo.RemoveChild(XNodoRecordset)
+                    End If
                 End If
 
             Case enumtbTipoDeclaracion.NodoDependiente
