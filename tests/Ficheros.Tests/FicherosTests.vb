@@ -58,6 +58,21 @@
         Assert.AreEqual("a.b   ", ProcessServer.ExecuteTask(Of FicherosModeloDetalle.DataFormatearCadenas, String)(AddressOf FicherosModeloDetalle.FormatearCadenas, New FicherosModeloDetalle.DataFormatearCadenas("a.b", 6, False), services))
     End Sub
 
+    ' A name in a declaration loses its accents and its ñ letter by letter, each letter keeping its case.
+    <Test()> Public Sub LosAcentosYLaEnheSeQuitanConservandoSuCaso()
+        Dim services As New ServiceProvider
+        Assert.AreEqual("Nono Gomez", ProcessServer.ExecuteTask(Of FicherosModeloDetalle.DataTratarSimEsp, String)(AddressOf FicherosModeloDetalle.TratarSimbolosEspeciales, New FicherosModeloDetalle.DataTratarSimEsp("Ñoño Gómez", True), services))
+    End Sub
+
+    ' A decimal declared without sign is divided whole: 12345 by 100 is 123,45.
+    <Test()> Public Sub UnDecimalSinSignoSeDivideEntero()
+        Dim log As New DataFicheroTextoInfo(1, 1, 1, "Importe")
+        log.Valor = "12345"
+        log.TipoDato = EnumTipoCampoDeclaracion.TipoDecimal
+        log.DividirPor = "100"
+        Assert.AreEqual(Format(123.45, "N2"), ExpertisApp.ExecuteTask(Of DataFicheroTextoInfo, String)(AddressOf FicherosModeloDeclaracion.AplicarFormatoCampo, log))
+    End Sub
+
     ' The period written for the declaration: the month, else the quarter, else the year.
     <Test()> Public Sub ElPeriodoEsElMesOElTrimestreOElAnio()
         Dim d As New FicherosModeloDetalle.EstFinalDataFile
