@@ -82,11 +82,11 @@ Imports System.Threading
                  "UltimaMedida", 1120, "MedidaReseteo", 60, "IDOperario", Operario)
         PlanActivo(prev, activo, "ContadorFecha", enumpaContadorFecha.Contador, "IDContadorPrev", contador, "IntervaloContador", 100, _
                    "FechaInicio", #1/5/2026#, "FechaUltima", #2/2/2026#, "PeriodoMinimo", 0, "Obligatorio", True)
-        Dim r() As DataRow = Planificar(activo, #2/1/2026#, #3/5/2026#)
+        Dim r() As DataRow = Planificar(activo, #2/1/2026#, #3/10/2026#)
         Assert.AreEqual(3, r.Length)
         Assert.AreEqual(#2/16/2026#, r(0)("FechaSolicitud"), "the reading at which 100 units are reached")
-        Assert.AreEqual(#2/20/2026#, r(1)("FechaSolicitud"), "the 40 left at 10 a day")
-        Assert.AreEqual(#3/2/2026#, r(2)("FechaSolicitud"), "100 more at 10 a day")
+        Assert.AreEqual(#2/26/2026#, r(1)("FechaSolicitud"), "100 more at 10 a day: the reading of the 16th is not counted again")
+        Assert.AreEqual(#3/9/2026#, r(2)("FechaSolicitud"), "100 more at 10 a day, Sunday the 8th left out: the Monday")
     End Sub
 
     <Test()> Public Sub LasOrdenesGeneradasDelPlanLlevanSusMaterialesYSuContrata()
