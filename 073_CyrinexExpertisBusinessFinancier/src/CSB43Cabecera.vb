@@ -249,9 +249,8 @@ Public Class CSB43Cabecera
         Dim oDataCSB43 As Data.DataTable
         Dim f As Filter
 
-        ' VB declares upper bounds, so ids has Length + 1 slots. The last slot stays Nothing
-        ' and is passed in the IN list along with the real IDs.
-        Dim ids(data.IDMovimientos.Length) As Object
+        ' VB declares upper bounds, so ids is declared up to Length - 1 to hold just the IDs.
+        Dim ids(data.IDMovimientos.Length - 1) As Object
         data.IDMovimientos.CopyTo(ids, 0)
 
         ' Conciliamos los Movimientos sin Procesar.
