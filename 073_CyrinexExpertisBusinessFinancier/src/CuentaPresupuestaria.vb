@@ -318,12 +318,15 @@ Public Class CuentaPresupuestaria
                 ' The filter is composed to an ADO expression so DataTable.Select can match
                 ' against the rows already loaded, without a query per account.
                 filterCuentaOrigen = lofiltro.Compose(New AdoFilterComposer)
-                rowsCuentas = CuentasFinales.Select(filterCuentaOrigen)
+                ' Rows added earlier in this loop are not counted, so every period of a new
+                ' account is copied.
+                rowsCuentas = CuentasFinales.Select(filterCuentaOrigen, Nothing, DataViewRowState.OriginalRows)
                 If IsNothing(rowsCuentas) OrElse rowsCuentas.Length = 0 Then
                     drCuentasFinales = CuentasFinales.NewRow()
-                    ' ItemArray copies every column of the origin row. The year is then
-                    ' overwritten, so the new row differs from the origin only in IDEjercicio.
+                    ' ItemArray copies every column of the origin row. The identifier and the
+                    ' year are then overwritten.
                     drCuentasFinales.ItemArray = rowCuentasOri.ItemArray
+                    drCuentasFinales("IDPresupuesto") = AdminData.GetAutoNumeric()
                     drCuentasFinales("IDEjercicio") = data.IDEjercicioDestino
                     CuentasFinales.Rows.Add(drCuentasFinales)
                 End If
@@ -369,6 +372,7 @@ Public Class CuentaPresupuestaria
                         If IsNothing(rowsCentros) OrElse rowsCentros.Length = 0 Then
                             drFinal = dtPresupDestino.NewRow()
                             drFinal.ItemArray = drOrigen.ItemArray
+                            drFinal("IDPresupuesto") = AdminData.GetAutoNumeric()
                             drFinal("IDEjercicio") = data.IDEjercicioDestino
                             dtPresupDestino.Rows.Add(drFinal)
                         End If
@@ -412,9 +416,7 @@ Public Class CuentaPresupuestaria
                     If IsNothing(rowsPresupuestos) OrElse rowsPresupuestos.Length = 0 Then
                         drNuevo = dtPresupDestino.NewRow()
                         drNuevo.ItemArray = drPresupuesto.ItemArray
-                        ' This branch and the one without overwrite give copied rows a fresh
-                        ' IDPresupuesto. The overwrite branch keeps the origin row's value
-                        ' through ItemArray.
+                        ' Like the other branches, this gives copied rows a fresh IDPresupuesto.
                         drNuevo("IDPresupuesto") = AdminData.GetAutoNumeric()
                         drNuevo("IDEjercicio") = data.IDEjercicioDestino
                         dtPresupDestino.Rows.Add(drNuevo)
