@@ -36,7 +36,7 @@ Public Class ContabilizacionCobro
     <Task()> Public Shared Sub RecuperarElementosDescontabilizar(ByVal data As DataDescontabilizacion, ByVal services As ServiceProvider)
         Dim f As New Filter
 
-        If data.IDProcess.Equals(Guid.Empty) AndAlso data.ElementosDescontabilizar.Rows.Count = 0 Then ApplicationService.GenerateError("Debe indicar algún Cobro para Descontabilizar. Revise sus datos.")
+        If data.IDProcess.Equals(Guid.Empty) AndAlso (data.ElementosDescontabilizar Is Nothing OrElse data.ElementosDescontabilizar.Rows.Count = 0) Then ApplicationService.GenerateError("Debe indicar algún Cobro para Descontabilizar. Revise sus datos.")
         ' Rows passed in take precedence over IDProcess; IDProcess is used only when no rows are
         ' given.
         If Not data.ElementosDescontabilizar Is Nothing AndAlso data.ElementosDescontabilizar.Rows.Count > 0 Then
@@ -292,8 +292,8 @@ Public Class ContabilizacionCobro
         Dim strFilter As String = f.Compose(New AdoFilterComposer)
         Dim drElements() As DataRow = data.ElementosDescuadrados.Select(strFilter)
         ' No journal lines are deleted on this path; only the collection's fields are reset, and
-        ' only when the row exists and a new situation of at least Pendiente was given.
-        If drElements.Length > 0 AndAlso (info.NuevaSituacion >= enumCobroSituacion.Pendiente) Then
+        ' only when the row exists.
+        If drElements.Length > 0 Then
             drElements(0)("Contabilizado") = enumContabilizado.No
             ' Contabilizado was just set to No, so this test depends only on RecibidoEfecto.
             If Nz(drElements(0)("Contabilizado"), enumContabilizado.No) = enumContabilizado.No AndAlso Nz(drElements(0)("RecibidoEfecto"), enumContabilizado.No) = enumContabilizado.No Then
