@@ -31,7 +31,7 @@ Namespace Global.Cyrinex.Expertis.Business.Financiero
 
       Dim fDes As New Filter
       ' Either a list of payments or a process ID must be supplied.
-      If data.IDProcess.Equals(Guid.Empty) AndAlso data.ElementosDescontabilizar.Rows.Count = 0 Then
+      If data.IDProcess.Equals(Guid.Empty) AndAlso (data.ElementosDescontabilizar Is Nothing OrElse data.ElementosDescontabilizar.Rows.Count = 0) Then
         BE.ApplicationService.GenerateError("Debe indicar algún Pago para Descontabilizar. Revise sus datos.")
       End If
       ' An explicit list of payments takes precedence over the process ID; IDProcess is used only
