@@ -150,19 +150,17 @@ Public Class ContabilizacionEfectos
     <Task()> Public Shared Sub DescontabilizarRemesaPagoDescuadrado(ByVal data As ProcesoContabilizacion.DataProvocaDescuadre, ByVal services As ServiceProvider)
         If data.ElementosDescuadrados IsNot Nothing AndAlso data.ElementosDescuadrados.Rows.Count > 0 Then
             Dim info As ProcessInfoContabilizacion = services.GetService(Of ProcessInfoContabilizacion)()
-            ' With NuevaSituacion unset or -1, no row is changed and nothing is saved.
-            If info.NuevaSituacion.HasValue AndAlso info.NuevaSituacion >= 0 Then
-                Dim rowes() As DataRow = data.ElementosDescuadrados.Select("IDPago=" & data.IDDescuadra)
-                For i As Integer = 0 To rowes.Length - 1
-                    Dim dr As DataRow = rowes(i)
-                    dr("GeneradoAsientoRemesa") = enumContabilizado.NoContabilizado
-                    dr("Situacion") = info.NuevaSituacion
-                    dr("FechaPago") = DBNull.Value
-                    ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Pago.ActualizarFechaParaDeclaracionFactura, New DataRowPropertyAccessor(dr), services)
-                    ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Cobro.ActualizarFechaCobroDesdePago, New DataRowPropertyAccessor(dr), services)
-                Next
-                BE.BusinessHelper.UpdatePackage(New UpdatePackage(data.ElementosDescuadrados))
-            End If
+            Dim rowes() As DataRow = data.ElementosDescuadrados.Select("IDPago=" & data.IDDescuadra)
+            For i As Integer = 0 To rowes.Length - 1
+                Dim dr As DataRow = rowes(i)
+                dr("GeneradoAsientoRemesa") = enumContabilizado.NoContabilizado
+                ' With NuevaSituacion unset or -1, Situacion is kept.
+                If info.NuevaSituacion.HasValue AndAlso info.NuevaSituacion >= 0 Then dr("Situacion") = info.NuevaSituacion
+                dr("FechaPago") = DBNull.Value
+                ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Pago.ActualizarFechaParaDeclaracionFactura, New DataRowPropertyAccessor(dr), services)
+                ProcessServer.ExecuteTask(Of IPropertyAccessor)(AddressOf Cobro.ActualizarFechaCobroDesdePago, New DataRowPropertyAccessor(dr), services)
+            Next
+            BE.BusinessHelper.UpdatePackage(New UpdatePackage(data.ElementosDescuadrados))
         End If
     End Sub
 
