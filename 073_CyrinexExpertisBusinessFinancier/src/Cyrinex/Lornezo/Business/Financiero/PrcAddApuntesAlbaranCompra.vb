@@ -52,15 +52,17 @@ Namespace Global.Cyrinex.Expertis.Business.Financiero
                         Dim strFilter As String = oFlt.Compose(New AdoFilterComposer)
 
                         Dim aDataRows() As DataRow
-                        ' The entry's rows are found by year and entry number. Only the first
-                        ' row's IDDocumento is updated as the delivery note line.
+                        ' The entry's rows are found by year and entry number. Each row's
+                        ' IDDocumento is updated as a delivery note line.
                         aDataRows = data.Asientos.Apuntes.Select(strFilter)
                         If aDataRows.Length > 0 Then
-                            Dim ID As Integer = aDataRows(0).Item("IDDocumento")
-                            Dim oDatagird2 As New DataActualizarLineasAlbaran(ID, Estado.IDEjercicio)
+                            For Each aDataRow As DataRow In aDataRows
+                                Dim ID As Integer = aDataRow.Item("IDDocumento")
+                                Dim oDatagird2 As New DataActualizarLineasAlbaran(ID, Estado.IDEjercicio)
 
-                            ProcessServer.ExecuteTask(Of DataActualizarLineasAlbaran) _
-                                (AddressOf ActualizarLineasAlbaranContabilizadas, oDatagird2, services)
+                                ProcessServer.ExecuteTask(Of DataActualizarLineasAlbaran) _
+                                    (AddressOf ActualizarLineasAlbaranContabilizadas, oDatagird2, services)
+                            Next
 
                             ' The year comes from the entry row, not from the status.
                             Dim aux As New ProcesoAddApuntes.DataEliminarAsientosGenerados(aDataRows(0).Item("IDEjercicio"), Estado.NAsiento, oResult.Asientos)
