@@ -63,6 +63,16 @@
         Assert.AreEqual(14, esp.PeriodoCierre)
     End Sub
 
+    <Test()> Public Sub LasFechasDeUnPeriodoCambianSiNoPisanLasDeOtro()
+        Dim y As Integer = AñoLibre()
+        Dim ej As String = Ejercicio(New Date(y, 1, 1), New Date(y, 12, 31))
+        Dim bo As New Cierre()
+        Dim enero As DataRow = bo.ApplyBusinessRule("FechaHasta", New Date(y, 1, 30), Periodos(ej).Rows(1))
+        Assert.AreEqual(New Date(y, 1, 30), enero("FechaHasta"))
+        Dim ex As Exception = Assert.Catch(Of Exception)(Sub() bo.ApplyBusinessRule("FechaHasta", New Date(y, 2, 10), Periodos(ej).Rows(1)))
+        StringAssert.Contains("Compruebe las Fechas", Mensaje(ex))
+    End Sub
+
     <Test()> Public Sub LosPeriodosNoSeRegeneranEnUnEjercicioCerradoNiTrasUnCierre()
         Dim y As Integer = AñoLibre()
         Dim ej As String = Ejercicio(New Date(y, 1, 1), New Date(y, 12, 31))

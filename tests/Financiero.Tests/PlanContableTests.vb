@@ -32,6 +32,18 @@
         Assert.AreEqual("Clientes nacionales", c.Rows(0)("DescCContable"))
     End Sub
 
+    <Test()> Public Sub CopiarLasCuentasPresupuestariasLlevaTodosLosPeriodosDeCadaCuenta()
+        Dim origen As String = NuevoEjercicio()
+        Dim destino As String = NuevoEjercicio()
+        For periodo As Integer = 1 To 2
+            Insertar(New CuentaPresupuestaria(), "IDPresupuesto", NuevoID(), "IDEjercicio", origen, "IDCContable", "6000001", "IDPeriodo", periodo, "ImporteA", 100 * periodo)
+        Next
+        Tarea(Of CuentaPresupuestaria.DataCopiarCuentas, Boolean)(AddressOf CuentaPresupuestaria.CopiarCuentasPresupuestarias, _
+            New CuentaPresupuestaria.DataCopiarCuentas(origen, destino, "6000001", "6000001", False))
+        Dim copia As DataTable = New CuentaPresupuestaria().Filter(New StringFilterItem("IDEjercicio", destino), "IDPeriodo")
+        Assert.AreEqual(New Double() {100, 200}, copia.AsEnumerable().Select(Function(r) CDbl(r("ImporteA"))).ToArray())
+    End Sub
+
     <Test()> Public Sub SinNivelesDeMayorSoloSeGuardaLaCuenta()
         Dim ej As String = NuevoEjercicio()
         Cuenta(ej, "5720001")
