@@ -1091,8 +1091,10 @@ Partial Public Class EjercicioContable : Inherits BusinessHelper
                 If dtDC2.Rows.Count > 0 Then
                     'Buscamos los asientos
                     Dim lstProv As List(Of DataRow) = dtDC2.AsEnumerable.Where(Function(x) x("IDEjercicio") = data.IDEjercicio).ToList
-                    strIDEjercicioProv = data.IDEjercicio
-                    nAsientoProv = lstProv(0)("NAsiento")
+                    If lstProv.Count > 0 Then
+                        strIDEjercicioProv = data.IDEjercicio
+                        nAsientoProv = lstProv(0)("NAsiento")
+                    End If
                     If PConta.ContabilidadMultiple AndAlso Length(strEjercicioTributario) > 0 Then
                         Dim lstCli As List(Of DataRow) = dtDC2.AsEnumerable.Where(Function(x) x("IDEjercicio") = strEjercicioTributario).ToList
                         If lstCli.Count > 0 Then
