@@ -162,4 +162,15 @@
         Assert.AreEqual(1, apertura.dtApuntes.Rows.Count, "an opening entry keeps it")
     End Sub
 
+    <Test()> Public Sub ElSaldoDeUnaCuentaAUnaFechaDejaFueraLosApuntesPosteriores()
+        Const Banco As String = "5720000001"
+        Cuenta(ej, Banco)
+        AsientoCuadrado(ej, NumeroAsiento(), New Date(y, 3, 15), Banco, Cliente, 100)
+        AsientoCuadrado(ej, NumeroAsiento(), New Date(y, 6, 15), Banco, Cliente, 50)
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDCContable", Banco))
+        Dim saldo As DataTable = Tarea(Of DiarioContable.DataCuentaSaldo, DataTable)(AddressOf DiarioContable.CuentaSaldo, New DiarioContable.DataCuentaSaldo(ej, f, New Date(y, 4, 30)))
+        Assert.AreEqual(100, CDbl(saldo.Rows(0)("SaldoA")))
+    End Sub
+
 End Class
