@@ -45,7 +45,7 @@ Partial Public Class ObraCabecera
                     arr(i) = row("IDLineaCentro")
                 Next
 
-                Dim where As String = New InListFilterItem("IDLineaCentro", arr).Compose(New AdoFilterComposer)
+                Dim where As String = "NOT (" & New InListFilterItem("IDLineaCentro", arr).Compose(New AdoFilterComposer) & ")"
                 For Each row As DataRow In dt.Select(where)
                     AdminData.ExecuteNonQuery("sp_GenerarObraCentro", False, data.IDObra, row("IDLineaCentro"), data.IDTrabajo, AdminData.GetAutoNumeric, data.IDArticulo, data.IDCContable, data.Facturable, row("IDCentro"), data.UserName)
                 Next
