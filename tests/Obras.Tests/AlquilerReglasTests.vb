@@ -142,4 +142,21 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnLocalNuevoVendidoTomaLosCompradoresDelCliente()
+        ' A new unit of the seeded promotion 4300100 sold to the client whose buyer is 4300401
+        ' (db/app/seed/50_043_ObraPromo.sql), as its saving (ProcesoObraPromo.GenerarContratantes) treats it.
+        Dim idLocal As Integer = NuevoID()
+        Dim compradores As DataRow() = EnLlamada(Function(s)
+                                                     Dim doc As New DocumentoObraPromo(4300100)
+                                                     Dim dr As DataRow = doc.dtVentaLocal.NewRow()
+                                                     dr("IDLocal") = idLocal
+                                                     dr("IDCliente") = Cliente
+                                                     doc.dtVentaLocal.Rows.Add(dr)
+                                                     ProcessServer.ExecuteTask(Of DataDocRow)(AddressOf ProcesoObraPromo.GenerarContratantes, New DataDocRow(doc, dr), s)
+                                                     Return doc.dtVentaClienteComprador.Select("IDLocal = " & idLocal)
+                                                 End Function)
+        Assert.AreEqual(1, compradores.Length)
+        Assert.AreEqual(4300401, CInt(compradores(0)("IDComprador")))
+    End Sub
+
 End Class

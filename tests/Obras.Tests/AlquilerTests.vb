@@ -144,4 +144,54 @@
         Assert.AreEqual(1, EnLlamada(Function(s) ProcessServer.ExecuteTask(Of dataConfigCalculoFacturacion, Double)(AddressOf CalculoFacturacion.DiferenciaDias, data, s)), 0.000001)
     End Sub
 
+    <Test()> Public Sub UnaVentaDelAlquilerFacturaSoloLoQueQuedaSinFacturar()
+        ' 10 sold at 5 on a note of the rental (CalculoFacturacion.CalcularVentas), 4 of them invoiced already: 6 left, 30.
+        Dim alb As Integer = NuevoID()
+        Dim lin As Integer = NuevoID()
+        Dim fra As Integer = NuevoID()
+        Fila(New AlbaranVentaCabecera(), "IDAlbaran", alb, "NAlbaran", "AV078-" & alb, "FechaAlbaran", #6/3/2024#, "IDTipoAlbaran", "A078DEP", _
+             "IDCliente", Cliente, "IDMoneda", "EUR", "CambioA", 1, "CambioB", 1, "Estado", 0)
+        Fila(New AlbaranVentaLinea(), "IDLineaAlbaran", lin, "IDAlbaran", alb, "IDObra", Obra, "IDTrabajo", Trab, "IDArticulo", Material, "QServida", 10, "Precio", 5)
+        Fila(New FacturaVentaCabecera(), "IDFactura", fra, "NFactura", "FV078-" & fra, "FechaFactura", #6/10/2024#, "IDCliente", Cliente, "CambioA", 1, "CambioB", 1)
+        Fila(New FacturaVentaLinea(), "IDLineaFactura", NuevoID(), "IDFactura", fra, "IDLineaAlbaran", lin, "Cantidad", 4)
+        Try
+            Dim f As New Filter
+            f.Add(New NumberFilterItem("IDObra", Obra))
+            Dim data As New dataConfigCalculoFacturacion(#6/30/2024#, f, 0, False, False, enumomACalculoRiesgoCliente.Desactivado)
+            Dim r As DataRow = Tarea(Of dataConfigCalculoFacturacion, DataTable)(AddressOf CalculoFacturacion.GetLineasFacturacionAlquiler, data).Select("IDLineaAlbaran = " & lin).Single()
+            Assert.AreEqual(6, CDbl(r("QAFacturar")), 0.000001)
+            Assert.AreEqual(30, CDbl(r("Importe")), 0.000001)
+        Finally
+            ' Gone again, so that what the customer's rentals have to bill stays what the seeds give.
+            Dim fl As New FacturaVentaLinea
+            fl.Delete(fl.Filter(New NumberFilterItem("IDFactura", fra)))
+            Dim fc As New FacturaVentaCabecera
+            fc.Delete(fc.SelOnPrimaryKey(fra))
+            Dim al As New AlbaranVentaLinea
+            al.Delete(al.SelOnPrimaryKey(lin))
+            Dim ac As New AlbaranVentaCabecera
+            ac.Delete(ac.SelOnPrimaryKey(alb))
+        End Try
+    End Sub
+
+    <Test()> Public Sub LosTotalesDeUnaAgrupacionSumanTodosSusTiposDeIva()
+        ' A grouping of the pro-forma report (CalculoFacturacion.CalcularTotalesINF): 100 at 21% and 50 at 10%.
+        Dim reducido As String = NuevoCodigo("R")
+        Fila(New TipoIva(), "IDTipoIva", reducido, "DescTipoIva", "Reducido " & reducido, "Factor", 10)
+        Dim dt As New DataTable
+        dt.Columns.Add("IDObra", GetType(Integer))
+        dt.Columns.Add("Agrupacion", GetType(String))
+        dt.Columns.Add("IDTipoIva", GetType(String))
+        dt.Columns.Add("ImporteLineas", GetType(Double))
+        dt.Columns.Add("ImporteLineasIVA", GetType(Double))
+        dt.Columns.Add("Importetotal", GetType(Double))
+        dt.Rows.Add(Obra, "A", Iva, 100, 0, 0)
+        dt.Rows.Add(Obra, "A", reducido, 50, 0, 0)
+        For Each dr As DataRow In Tarea(Of CalculoFacturacion.DatosCalcTotalesINF, DataTable)(AddressOf CalculoFacturacion.CalcularTotalesINF, New CalculoFacturacion.DatosCalcTotalesINF(dt, 2)).Rows
+            Assert.AreEqual(150, CDbl(dr("ImporteLineas")), 0.000001)
+            Assert.AreEqual(26, CDbl(dr("ImporteLineasIVA")), 0.000001)
+            Assert.AreEqual(176, CDbl(dr("Importetotal")), 0.000001)
+        Next
+    End Sub
+
 End Class
