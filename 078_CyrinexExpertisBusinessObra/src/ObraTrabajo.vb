@@ -321,6 +321,7 @@ Public Class ObraTrabajo
                 data.Context("Borrar") = False
                 Dim oTrabajo As New ObraTrabajo
                 oTrabajo.ApplyBusinessRule("IdTipoTrabajo", data.Current("IdTipoTrabajo"), data.Current, data.Context)
+                data.Current("SubSubTipoTrabajo") = data.Value
                 data.Context("Borrar") = True
             End If
         End If
