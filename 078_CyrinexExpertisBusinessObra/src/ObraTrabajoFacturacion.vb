@@ -374,8 +374,9 @@ Partial Public Class ObraTrabajoFacturacion
         If Length(data.Value) > 0 Then
             data.Current(data.ColumnName) = data.Value
             ' This is the customer-currency version of CambioImporte. The amount becomes
-            ' PrecioVto before the recalculation.
+            ' PrecioVto, per unit of QInterna, before the recalculation.
             data.Current("PrecioVto") = data.Current("ImpVencimiento")
+            If Nz(data.Current("QInterna"), 0) <> 0 Then data.Current("PrecioVto") = data.Current("ImpVencimiento") / data.Current("QInterna")
             ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf CalcularImporteMonedaCliente, data, services)
         End If
 
