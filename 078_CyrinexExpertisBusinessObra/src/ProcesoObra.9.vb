@@ -15,6 +15,7 @@ Partial Public Class ProcesoObra
             ' The row-state filter also returns modified and deleted rows. Deleted rows fall
             ' through both branches below, because their RowState is Deleted.
             For Each dr As DataRow In doc.dtCentroControl.Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.Deleted Or DataViewRowState.ModifiedOriginal)
+                blnCambios = False
                 If dr.RowState = DataRowState.Added Then
                     ' An added line counts as a change only when it carries a non-zero actual
                     ' amount.
@@ -108,6 +109,7 @@ Partial Public Class ProcesoObra
         If Not doc.dtGastoControl.GetChanges Is Nothing AndAlso doc.dtGastoControl.GetChanges.Rows.Count > 0 Then
             Dim blnCambios As Boolean
             For Each dr As DataRow In doc.dtGastoControl.Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.Deleted Or DataViewRowState.ModifiedOriginal)
+                blnCambios = False
                 If dr.RowState = DataRowState.Added Then
                     blnCambios = CBool(Nz(dr("ImpRealGastoA"), 0) <> 0)
                 ElseIf dr.RowState = DataRowState.Modified AndAlso (dr("ImpRealGastoA") <> Nz(dr("ImpRealGastoA", DataRowVersion.Original), 0) OrElse Nz(dr("IDTrabajo"), 0) <> Nz(dr("IDTrabajo", DataRowVersion.Original), 0)) Then
@@ -174,6 +176,7 @@ Partial Public Class ProcesoObra
         If Not doc.dtVariosControl.GetChanges Is Nothing AndAlso doc.dtVariosControl.GetChanges.Rows.Count > 0 Then
             Dim blnCambios As Boolean
             For Each dr As DataRow In doc.dtVariosControl.Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.Deleted Or DataViewRowState.ModifiedOriginal)
+                blnCambios = False
                 If dr.RowState = DataRowState.Added Then
                     blnCambios = CBool(Nz(dr("ImpRealVariosA"), 0) <> 0)
                 ElseIf dr.RowState = DataRowState.Modified AndAlso (dr("ImpRealVariosA") <> Nz(dr("ImpRealVariosA", DataRowVersion.Original), 0) OrElse Nz(dr("IDTrabajo"), 0) <> Nz(dr("IDTrabajo", DataRowVersion.Original), 0)) Then
