@@ -87,4 +87,33 @@
         Assert.AreEqual(1, dt.Select("Facturado = True").Length)
     End Sub
 
+    ''' <summary>An amount typed on an entry of 3 units is the entry's amount: its price is a third of it.</summary>
+    <Test()> Public Sub UnImporteTecleadoEnUnEfectoDeVariasUnidadesEsSuImporte()
+        Dim bo As New ObraTrabajoFacturacion
+        Dim dt As DataTable = bo.AddNew()
+        Dim r As DataRow = dt.NewRow()
+        r("IDTipoIva") = Iva
+        r("QInterna") = 3
+        r("IDMoneda") = "EUR" : r("CambioA") = 1 : r("CambioB") = 1
+        dt.Rows.Add(r)
+        r = bo.ApplyBusinessRule("ImpVencimientoA", 600, r, New BusinessData)
+        Assert.AreEqual(200, CDbl(r("PrecioVtoA")), 0.000001)
+        Assert.AreEqual(600, CDbl(r("ImpVencimientoA")), 0.000001)
+        Assert.AreEqual(726, CDbl(r("ImpTotalA")), 0.000001)
+    End Sub
+
+    ''' <summary>A schedule of 4 entries, not periodified, spreads the job's 1000 over its 4 entries when its criterion is chosen.</summary>
+    <Test()> Public Sub ElCriterioDeGeneracionRepartePorElNumeroDeEfectos()
+        Dim bo As New ObraTrabajoTipoFacturacion
+        Dim r As DataRow = Calendario(Datos.Obra(), NuevoID(), NuevoID()).Rows(0)
+        r("Periodificable") = False
+        r("NumEfectos") = 4
+        r("ImpPrevQTrabajoVentaA") = 1000
+        Dim contexto As New BusinessData
+        contexto("ImpTrabajoA") = 1000
+        r = bo.ApplyBusinessRule("CriterioGeneracion", enumottfCriterioGeneracion.NoGenerarVtoFue, r, contexto)
+        Assert.AreEqual(1000, CDbl(r("ImporteTrabajoA")), 0.000001)
+        Assert.AreEqual(250, CDbl(r("ImporteA")), 0.000001)
+    End Sub
+
 End Class
