@@ -184,7 +184,7 @@ Partial Public Class ActualizarPrecios
                     data.Importe = drsGasto(0)("ImpPresupGastoA")
                     drsGasto(0)("ImpPresupGastoA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf IncrementarImporte, data, services)
                   End If
-                  drsGasto(0) = OGas.ApplyBusinessRule("ImpPresupGastoVentaA", drsGasto(0)("ImpPresupGastoVentaA"), drsGasto(0))
+                  drsGasto(0) = OGas.ApplyBusinessRule("ImpPresupGastoA", drsGasto(0)("ImpPresupGastoA"), drsGasto(0))
 
                 Case enumTipoActualizacionPreciosObras.ImporteVenta
                   ' The sale amount is only raised when the cost is non-zero; a zero cost forces
