@@ -92,6 +92,12 @@
         End Try
     End Sub
 
+    ' Yearly periods: a work within one calendar year has one period (none would leave it without progress).
+    <Test()> Public Sub UnTrabajoDeUnSoloAnoTieneUnPeriodoAnual()
+        Dim data As New AvanceTrabajo.dataGeneraPeriodos(0, #1/1/2024#, #12/31/2024#, enumcpPeriodo.Anual, 1)
+        Assert.AreEqual(1, Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of AvanceTrabajo.dataGeneraPeriodos, Integer)(AddressOf AvanceTrabajo.CalcularPeriodoFinal, data))
+    End Sub
+
     <Test()> Public Sub UnaCertificacionNoTomaElNumeroDeOtraDelProyecto()
         Dim IDObra As Integer = Datos.Obra()
         Datos.Certificacion(IDObra, 1)
