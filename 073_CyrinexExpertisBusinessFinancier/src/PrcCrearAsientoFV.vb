@@ -197,6 +197,7 @@ Partial Public Class PrcCrearAsientoFV
         flEstadoNoVendido.Add("EstadoStock", FilterOperator.Equal, enumavlEstadoStock.stkEstadoPdte)
         flEstadoNoVendido.Add(New IsNullFilterItem("EstadoStock", True))
         For Each elem In doc.AsientoCabecera.Items
+            cPdte = Nothing
             f.Clear()
             f.Add("IDFactura", FilterOperator.Equal, elem.IDDocumento)
             f.Add(flEstadoNoVendido)
@@ -238,7 +239,7 @@ Partial Public Class PrcCrearAsientoFV
                             BusinessProcesses.ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf CrearAnalitica, data2, services)
 
                         End If
-                        cPdte = row2("CContable") & String.Empty
+                        cPdte = Nz(row2("CContable"), item.IDCContable)
 
                     End If
                 Next row2
@@ -282,6 +283,7 @@ Partial Public Class PrcCrearAsientoFV
 
         Dim cMCia As String
         For Each elem In doc.AsientoCabecera.Items
+            cMCia = Nothing
             f.Clear()
             f.Add("IDFactura", FilterOperator.Equal, elem.IDDocumento)
             f.Add("EstadoStock", FilterOperator.Equal, enumavlEstadoStock.stkEstadoVendido)
@@ -363,6 +365,7 @@ Partial Public Class PrcCrearAsientoFV
         flEstadoNoVendido.Add("EstadoStock", FilterOperator.Equal, enumavlEstadoStock.stkEstadoPdte)
         flEstadoNoVendido.Add(New IsNullFilterItem("EstadoStock", True))
         For Each elem In doc.AsientoCabecera.Items
+            cMCia = Nothing
             f.Clear()
             f.Add("IDFactura", FilterOperator.Equal, elem.IDDocumento)
             f.Add(flEstadoNoVendido)
@@ -399,7 +402,7 @@ Partial Public Class PrcCrearAsientoFV
                             BusinessProcesses.ProcessServer.ExecuteTask(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf CrearAnalitica, data2, services)
 
                         End If
-                        cMCia = row2("CCStocks") & String.Empty
+                        cMCia = Nz(row2("CCStocks"), item.IDCContable)
 
                     End If
                 Next row2
