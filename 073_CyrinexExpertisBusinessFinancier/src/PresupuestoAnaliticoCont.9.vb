@@ -193,10 +193,10 @@ Partial Public Class PresupuestoAnaliticoCont
             f.Add(New StringFilterItem("IDCentroCoste", FilterOperator.LessThanOrEqual, data.IDCentroCosteHasta))
         End If
         If Length(data.IDCentroGestionDesde) > 0 Then
-            f.Add(New StringFilterItem("IDCentroCoste", data.IDCentroGestionDesde))
+            f.Add(New StringFilterItem("IDCentroGestion", FilterOperator.GreaterThanOrEqual, data.IDCentroGestionDesde))
         End If
         If Length(data.IDCentroGestionHasta) > 0 Then
-            f.Add(New StringFilterItem("IDCentroCoste", data.IDCentroGestionHasta))
+            f.Add(New StringFilterItem("IDCentroGestion", FilterOperator.LessThanOrEqual, data.IDCentroGestionHasta))
         End If
         dtCuentasAgrupacion = New DataEngine().Filter("vNegCuentasAgrupacion", f)
 
