@@ -110,7 +110,7 @@ Public Class PrcCrearAsientoCierreIVA
 
             For Each dr As DataRow In dt.Rows
                 ' Rows with a zero A amount are skipped, even if their B amount is not zero.
-                If dr("ImpIntrastatA") <> 0 Then
+                If Nz(dr("ImpIntrastatA"), 0) <> 0 Then
                     'Crear el apunte
                     Dim Apte As New Apunte
                     Apte.IDEjercicio = Doc.AsientoCabecera.IDEjercicio
@@ -194,7 +194,7 @@ Public Class PrcCrearAsientoCierreIVA
 
             For Each dr As DataRow In dt.Rows
                 ' Rows with a zero A amount are skipped, even if their B amount is not zero.
-                If dr("ImpIntrastatA") <> 0 Then
+                If Nz(dr("ImpIntrastatA"), 0) <> 0 Then
                     'Crear el apunte
                     Dim Apte As New Apunte
                     Apte.IDEjercicio = Doc.AsientoCabecera.IDEjercicio
