@@ -118,4 +118,19 @@
         Assert.AreEqual(0, doc.dtAnalitica.Select("IDApunte = " & sinAnalitica).Length, "an account that is not analytic gets no split")
     End Sub
 
+    <Test()> Public Sub UnApunteNegativoQuePasaAlHaberSeReparteConElSignoDeSuImporte()
+        Const Abono As String = "6290000002"
+        Cuenta(ej, Abono, analitica:=True)
+        Insertar(New PlanContableAnalitico(), "IDEjercicio", ej, "IDCContable", Abono, "IDCentroCoste", "CC1", "Porcentaje", 100)
+        Dim doc As New DocumentoAsientoContable(New AsientoCab(ej, New Date(y, 2, 1), enumDiarioTipoApunte.Manual), New ServiceProvider())
+        doc.NAsiento = 1
+        Dim apte As New Apunte()
+        apte.IDEjercicio = ej : apte.IDCContable = Abono : apte.DH = "D" : apte.ImporteApunteA = -50 : apte.DescApunte = "Abono"
+        Dim d As New ProcesoContabilizacion.DataCrearApunteEnDocumento(doc, apte)
+        Tarea(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf ProcesoContabilizacion.CrearApunteEnDocumento, d)
+        Tarea(Of ProcesoContabilizacion.DataCrearApunteEnDocumento)(AddressOf ProcesoContabilizacion.CrearAnalitica, d)
+        Assert.AreEqual(-50, doc.dtApuntes.Rows(0)("ImpApunteA"))
+        Assert.AreEqual(-50, doc.dtAnalitica.Select("IDApunte = " & d.IDApunte)(0)("ImporteA"), "the split keeps the sign of the line it moved to the credit")
+    End Sub
+
 End Class
