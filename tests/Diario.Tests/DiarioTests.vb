@@ -149,6 +149,22 @@
         Assert.AreEqual(400, CDbl(filas.Rows(0)("Presupuesto")), 0.001)
     End Sub
 
+    ' A budget line's month to leave out (the budget grid's rule on MesAAnular, RepartirPresupuesto):
+    ' 1000 goes over the other eleven months of DIA24 and the left-out December keeps 0.
+    <Test()> Public Sub ElPresupuestoSeRepartePorLosMesesYElMesAnuladoQuedaACero()
+        Dim f As New Filter
+        f.Add(New StringFilterItem("IDEjercicio", Ejercicio))
+        f.Add(New StringFilterItem("IDCContable", "-"))
+        Dim datos As New PresupuestoAnaliticoCont.DataGetPresupuestos(Ejercicio, Cyrinex.Expertis.Business.BusinessEnum.enumTipoPresup.PlanContable, f)
+        Dim filas As DataTable = ExpertisApp.ExecuteTask(Of PresupuestoAnaliticoCont.DataGetPresupuestos, DataTable)(AddressOf PresupuestoAnaliticoCont.ObtenerDataSourceDetallePresupuestos, datos)
+        Dim r As DataRow = filas.NewRow()
+        r("IDEjercicio") = Ejercicio : r("Presupuesto") = 1000 : r("MesAAnular") = "12"
+        filas.Rows.Add(r)
+        Call New DataEngine().ExecuteTask(GetType(PresupuestoAnaliticoCont), "RepartirPresupuesto", New BusinessRuleData("MesAAnular", "12", New DataRowPropertyAccessor(r), Nothing))
+        Assert.AreEqual(0, CDbl(r("12")))
+        Assert.AreEqual(1000, Enumerable.Range(1, 11).Sum(Function(m) CDbl(r(CStr(m)))), 0.001)
+    End Sub
+
     ' The journal's "Ver Orden Fabricación" on a line of a product's entry (IDTipoApunte 24) whose
     ' document is the movement line of OF045-0001's report (230302): MORDFABR opens on that order.
     <Test()> Public Sub VerOrdenFabricacionAbreLaOrdenDelMovimientoDelApunte()
