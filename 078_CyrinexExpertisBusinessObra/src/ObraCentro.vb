@@ -157,8 +157,8 @@ Public Class ObraCentro
                 ' cost rate, so the cost amount is not left at zero.
                 If data.ColumnName = "PrecioVentaA" AndAlso Nz(data.Current("TasaPrevCentroA"), 0) = 0 Then _
                     data.Current.Item("TasaPrevCentroA") = data.Current("PrecioVentaA")
-                data.Current.Item("ImpPrevCentroA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("TasaPrevCentroA")
-                data.Current.Item("ImpPrevCentroVentaA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("PrecioVentaA")
+                data.Current.Item("ImpPrevCentroA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("TasaPrevCentroA"), 0)
+                data.Current.Item("ImpPrevCentroVentaA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("PrecioVentaA"), 0)
 
                 'Recalculamos margen
                 Dim dcm As New General.Comunes.DatosCalculoMargen(Nz(data.Current("ImpPrevCentroVentaA"), 0), Nz(data.Current("ImpPrevCentroA"), 0))
