@@ -132,8 +132,8 @@ Public Class ObraMOD
           data.Current("TasaPrevModA") = data.Current("PrecioVentaA")
         End If
         'Importes
-        data.Current("ImpPrevModA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("TasaPrevModA")
-        data.Current("ImpPrevModVentaA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("PrecioVentaA")
+        data.Current("ImpPrevModA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("TasaPrevModA"), 0)
+        data.Current("ImpPrevModVentaA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("PrecioVentaA"), 0)
         'Margen
         Dim odatos As New Comunes.DatosCalculoMargen(Nz(data.Current("ImpPrevModVentaA"), 0), Nz(data.Current("ImpPrevModA"), 0))
         data.Current("MargenPrev") = ProcessServer.ExecuteTask(Of Comunes.DatosCalculoMargen, Double)(AddressOf Comunes.CalcularMargen, odatos, services)
