@@ -112,8 +112,8 @@ Public Class ObraPresupMOD
 
                 ' Cost and sale amounts use per-unit hours, not total hours. For example, 3 hours
                 ' at a rate of 20 gives 60.
-                data.Current("ImpPresupModA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("TasaPresupModA")
-                data.Current("ImpPresupModVentaA") = Nz(data.Current("HorasUnidad"), 0) * data.Current("PrecioVentaA")
+                data.Current("ImpPresupModA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("TasaPresupModA"), 0)
+                data.Current("ImpPresupModVentaA") = Nz(data.Current("HorasUnidad"), 0) * Nz(data.Current("PrecioVentaA"), 0)
 
                 Dim datos As New Comunes.DatosCalculoMargen(Nz(data.Current("ImpPresupModVentaA"), 0), Nz(data.Current("ImpPresupModA"), 0))
                 data.Current("MargenPresup") = ProcessServer.ExecuteTask(Of Comunes.DatosCalculoMargen, Double)(AddressOf Comunes.CalcularMargen, datos, services)
