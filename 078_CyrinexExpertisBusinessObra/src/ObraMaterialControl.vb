@@ -181,7 +181,7 @@ Public Partial Class ObraMaterialControl
                     '(una incidencia no selecciona por FLT pq. al aceptar desde la ventana
                     'de FLT el trabajo ya fue seleccionado)
 
-                    If Length(data.Current.Item("IDObra")) = 0 Then
+                    If Length(data.Current.Item("IDObra")) = 0 OrElse data.Current.Item("IDObra") <> dtTrabajoTerm.Rows(0).Item("IDObra") Then
                         data.Current.Item("IDObra") = dtTrabajoTerm.Rows(0).Item("IDObra")
                         data.Current.Item("NObra") = dtTrabajoTerm.Rows(0).Item("NObra")
                     End If
