@@ -149,8 +149,9 @@ Public Class ObraGastoControl
                 dtObra = ProcessServer.ExecuteTask(Of DataRow, DataTable)(AddressOf GeneralObras.ComprobarTTerminado, dtTrabajos.Rows(0), services)
 
                 If Not dtObra Is Nothing AndAlso dtObra.Rows.Count > 0 Then
-                    ' A project already on the line is never overwritten by the job's project.
-                    If Length(data.Current("IDObra")) = 0 Then
+                    ' The project is taken from the job when none is set or when it differs from
+                    ' the job's project.
+                    If Length(data.Current("IDObra")) = 0 OrElse data.Current("IDObra") <> dtObra.Rows(0)("IDObra") Then
                         data.Current("IDObra") = dtObra.Rows(0)("IDObra")
                         data.Current("NObra") = dtObra.Rows(0)("NObra")
                     End If
