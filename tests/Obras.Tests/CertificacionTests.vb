@@ -124,6 +124,13 @@
         Assert.AreEqual(3, CDbl(fila("Total")), 0.000001, "3 x 2 x 1 x 0.5")
     End Sub
 
+    <Test()> Public Sub UnaMedidaTecleadaEnLaMedicionMultiplicaSuTotal()
+        Dim fila As BusinessData = Linea()
+        fila("QPI") = 30
+        fila = New ObraCertificacionMedicion().ApplyBusinessRule("Largo", 2, fila, Contexto())
+        Assert.AreEqual(60, CDbl(fila("Total")), 0.000001, "30 x 2 x 1 x 1")
+    End Sub
+
     <Test()> Public Sub SinCantidadPrevistaNoSeCalculaNada()
         Dim fila As BusinessData = New ObraCertificacionTrabajo().ApplyBusinessRule("QPI", 30, Linea(), Contexto(0))
         Assert.AreEqual(30, CDbl(fila("QPI")), "the value typed")

@@ -171,4 +171,13 @@
         Assert.AreEqual(35, CDbl(FilaTrabajo(control)("ImpPrevTrabajoA")), 0.000001, "75 - 40")
     End Sub
 
+    <Test()> Public Sub NoSeImputaMasDelCienPorCienDeUnProyecto()
+        Dim hija As Integer = Datos.Obra()
+        Fila(New ObraCoste(), "IDObraCoste", NuevoID(), "IDObra", Datos.Obra(), "IDObraHija", hija, "Porcentaje", 80, "PorcImputado", 80)
+        Dim bo As New ObraCoste
+        Dim linea As New BusinessData
+        linea("IDObraHija") = hija
+        StringAssert.Contains("más del 100%", Mensaje(Assert.Catch(Of Exception)(Sub() bo.ApplyBusinessRule("Porcentaje", 30, linea))), "80 imputed already")
+    End Sub
+
 End Class

@@ -142,4 +142,14 @@
         End Try
     End Sub
 
+    <Test()> Public Sub LaBajaSeRestaDelImporteConGastosGeneralesYBeneficioIndustrial()
+        Dim fila As New BusinessData
+        fila("IDTipoIva") = Iva
+        fila("ImpPresupVentaA") = 1000
+        fila("GastosGenerales") = 13
+        fila("BeneficioIndustrial") = 6
+        fila = New ObraPresupCabecera().ApplyBusinessRule("CoefBaja", 10, fila)
+        Assert.AreEqual(1071, CDbl(fila("Total")) - CDbl(fila("Iva")), 0.01, "the base: 1000 + 130 + 60, less 10%")
+    End Sub
+
 End Class
