@@ -56,10 +56,10 @@ Partial Public Class ProcesoObra
             ' recalculates the task.
             If _
               Nz(drV("ImpPrevModA"), Nothing) <> Nz(drV("ImpPrevModA", DataRowVersion.Original), Nothing) Or
-              Nz(drV("ImpPrevModVentaA"), Nothing) <> drV("ImpPrevModVentaA", DataRowVersion.Original) Or
-              Nz(drV("ImpRealModA"), Nothing) <> drV("ImpRealModA", DataRowVersion.Original) Or
-              Nz(drV("ImpFactModA"), Nothing) <> drV("ImpFactModA", DataRowVersion.Original) Or
-              Nz(drV("HorasPrevMod"), Nothing) <> drV("HorasPrevMod", DataRowVersion.Original) _
+              Nz(drV("ImpPrevModVentaA"), Nothing) <> Nz(drV("ImpPrevModVentaA", DataRowVersion.Original), Nothing) Or
+              Nz(drV("ImpRealModA"), Nothing) <> Nz(drV("ImpRealModA", DataRowVersion.Original), Nothing) Or
+              Nz(drV("ImpFactModA"), Nothing) <> Nz(drV("ImpFactModA", DataRowVersion.Original), Nothing) Or
+              Nz(drV("HorasPrevMod"), Nothing) <> Nz(drV("HorasPrevMod", DataRowVersion.Original), Nothing) _
               Then
               vbComprobarImportes = True
             End If
@@ -106,7 +106,7 @@ Partial Public Class ProcesoObra
         If vbComprobarImportes Then
           ' The recalculation runs once per qualifying row, so a task with several changed lines
           ' is recalculated once for each of them.
-          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtMod.TableName, CType(drV("IDTrabajo"), Integer))
+          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtMod.TableName, CType(drV("IDTrabajo", If(drV.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)), Integer))
           ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes) _
               (AddressOf GeneralObras.ConfigurarRecalculoImportes, datos, services)
         End If
@@ -147,10 +147,10 @@ Partial Public Class ProcesoObra
             End If
             If _
              Nz(drV("ImpPrevCentroA"), Nothing) <> Nz(drV("ImpPrevCentroA", DataRowVersion.Original), Nothing) Or
-             Nz(drV("ImpPrevCentroVentaA"), Nothing) <> drV("ImpPrevCentroVentaA", DataRowVersion.Original) Or
-             Nz(drV("ImpRealCentroA"), Nothing) <> drV("ImpRealCentroA", DataRowVersion.Original) Or
-             Nz(drV("ImpFactCentroA"), Nothing) <> drV("ImpFactCentroA", DataRowVersion.Original) Or
-             Nz(drV("HorasPrevCentro"), Nothing) <> drV("HorasPrevCentro", DataRowVersion.Original) _
+             Nz(drV("ImpPrevCentroVentaA"), Nothing) <> Nz(drV("ImpPrevCentroVentaA", DataRowVersion.Original), Nothing) Or
+             Nz(drV("ImpRealCentroA"), Nothing) <> Nz(drV("ImpRealCentroA", DataRowVersion.Original), Nothing) Or
+             Nz(drV("ImpFactCentroA"), Nothing) <> Nz(drV("ImpFactCentroA", DataRowVersion.Original), Nothing) Or
+             Nz(drV("HorasPrevCentro"), Nothing) <> Nz(drV("HorasPrevCentro", DataRowVersion.Original), Nothing) _
              Then
               vbComprobarImportes = True
             End If
@@ -189,7 +189,7 @@ Partial Public Class ProcesoObra
         End If
 
         If vbComprobarImportes Then
-          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtCentros.TableName, CType(drV("IDTrabajo"), Integer))
+          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtCentros.TableName, CType(drV("IDTrabajo", If(drV.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)), Integer))
           ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes) _
           (AddressOf GeneralObras.ConfigurarRecalculoImportes, datos, services)
         End If
@@ -213,6 +213,7 @@ Partial Public Class ProcesoObra
     If Not dtCambios Is Nothing AndAlso dtCambios.Rows.Count > 0 Then
 
       For Each drV As DataRow In doc.dtGastos.Select(Nothing, Nothing, DataViewRowState.Deleted Or DataViewRowState.ModifiedOriginal Or DataViewRowState.Added)
+        vbComprobarImportes = False
 
         If Not drV.RowState = DataRowState.Deleted Then
 
@@ -228,10 +229,10 @@ Partial Public Class ProcesoObra
             ' AplicarQ is compared in place of planned hours, so changing it alone recalculates
             ' the task.
             If Nz(drV("ImpPrevGastoA"), Nothing) <> Nz(drV("ImpPrevGastoA", DataRowVersion.Original), Nothing) _
-            Or Nz(drV("ImpPrevGastoVentaA"), Nothing) <> drV("ImpPrevGastoVentaA", DataRowVersion.Original) _
-            Or Nz(drV("ImpRealGastoA"), Nothing) <> drV("ImpRealGastoA", DataRowVersion.Original) _
-            Or Nz(drV("ImpFactGastoA"), Nothing) <> drV("ImpFactGastoA", DataRowVersion.Original) _
-            Or Nz(drV("AplicarQ"), Nothing) <> drV("AplicarQ", DataRowVersion.Original) _
+            Or Nz(drV("ImpPrevGastoVentaA"), Nothing) <> Nz(drV("ImpPrevGastoVentaA", DataRowVersion.Original), Nothing) _
+            Or Nz(drV("ImpRealGastoA"), Nothing) <> Nz(drV("ImpRealGastoA", DataRowVersion.Original), Nothing) _
+            Or Nz(drV("ImpFactGastoA"), Nothing) <> Nz(drV("ImpFactGastoA", DataRowVersion.Original), Nothing) _
+            Or Nz(drV("AplicarQ"), Nothing) <> Nz(drV("AplicarQ", DataRowVersion.Original), Nothing) _
              Then vbComprobarImportes = True
           End If
         Else
@@ -242,7 +243,7 @@ Partial Public Class ProcesoObra
 
         If vbComprobarImportes Then
 
-          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtGastos.TableName, CType(drV("IDTrabajo"), Integer))
+          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtGastos.TableName, CType(drV("IDTrabajo", If(drV.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)), Integer))
           ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datos, services)
         End If
       Next
@@ -265,6 +266,7 @@ Partial Public Class ProcesoObra
     If Not dtCambios Is Nothing AndAlso dtCambios.Rows.Count > 0 Then
 
       For Each drV As DataRow In doc.dtVarios.Select(Nothing, Nothing, DataViewRowState.ModifiedOriginal Or DataViewRowState.Deleted Or DataViewRowState.Added)
+        vbComprobarImportes = False
 
         ' A new miscellaneous line only triggers a recalculation when at least one of its
         ' amounts is non-zero, with null counted as zero.
@@ -278,16 +280,18 @@ Partial Public Class ProcesoObra
         ElseIf drV.RowState = DataRowState.Modified Then
 
           If Nz(drV("ImpPrevVariosA"), Nothing) <> Nz(drV("ImpPrevVariosA", DataRowVersion.Original), Nothing) _
-          Or Nz(drV("ImpPrevVariosVentaA"), Nothing) <> drV("ImpPrevVariosVentaA", DataRowVersion.Original) _
-          Or Nz(drV("ImpRealVariosA"), Nothing) <> drV("ImpRealVariosA", DataRowVersion.Original) _
-          Or Nz(drV("ImpFactVariosA"), Nothing) <> drV("ImpFactVariosA", DataRowVersion.Original) _
-          Or Nz(drV("AplicarQ"), Nothing) <> drV("AplicarQ", DataRowVersion.Original) _
+          Or Nz(drV("ImpPrevVariosVentaA"), Nothing) <> Nz(drV("ImpPrevVariosVentaA", DataRowVersion.Original), Nothing) _
+          Or Nz(drV("ImpRealVariosA"), Nothing) <> Nz(drV("ImpRealVariosA", DataRowVersion.Original), Nothing) _
+          Or Nz(drV("ImpFactVariosA"), Nothing) <> Nz(drV("ImpFactVariosA", DataRowVersion.Original), Nothing) _
+          Or Nz(drV("AplicarQ"), Nothing) <> Nz(drV("AplicarQ", DataRowVersion.Original), Nothing) _
            Then vbComprobarImportes = True
+        Else
+          vbComprobarImportes = True
         End If
 
         If vbComprobarImportes Then
 
-          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtVarios.TableName, CType(drV("IDTrabajo"), Integer))
+          Dim datos As New GeneralObras.DatosRecalcularImportes(doc, doc.dtVarios.TableName, CType(drV("IDTrabajo", If(drV.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)), Integer))
           ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datos, services)
         End If
       Next
