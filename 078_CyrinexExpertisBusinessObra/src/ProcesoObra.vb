@@ -62,16 +62,10 @@ Partial Public Class ProcesoObra
               m_objBonos.Add(rowObraOrigen("IDObra"), upData)
             End If
 
-            ' Each package receives every deleted table that has an IDObra column, not only the
+            ' Each package receives, from the deleted tables that have an IDObra column, only the
             ' deleted rows of its own project.
             If Not data.DeletedData Is Nothing Then
-              For Each strBotesName As String In data.DeletedData.Keys
-                For Each rowDeleted As DataRow In data.DeletedData(strBotesName).Rows
-                  If rowDeleted.Table.Columns.Contains("IDObra") Then
-                    upData.DeletedData(strBotesName) = data.DeletedData(strBotesName)
-                  End If
-                Next
-              Next
+              AsignarBorradosObra(data, upData, rowObraOrigen("IDObra"))
             End If
 
             ' The first row of an entity creates an empty copy of the source schema. Later rows
@@ -99,7 +93,7 @@ Partial Public Class ProcesoObra
                     upData.Add(objObra.SelOnPrimaryKey(rowDeleted("IDObra")))
                     m_objBonos.Add(rowDeleted("IDObra"), upData)
                   End If
-                  upData.DeletedData(strBotesName) = data.DeletedData(strBotesName)
+                  AsignarBorradosObra(data, upData, rowDeleted("IDObra"))
                 End If
               Next
             Next
@@ -243,6 +237,19 @@ Partial Public Class ProcesoObra
         doc.HeaderRow("IDObra") = AdminData.GetAutoNumeric
       End If
     End If
+  End Sub
+
+  Private Shared Sub AsignarBorradosObra(ByVal data As UpdatePackage, ByVal upData As UpdatePackage, ByVal IDObra As Object)
+    For Each strBotesName As String In data.DeletedData.Keys
+      Dim dtBorrados As DataTable = data.DeletedData(strBotesName)
+      If dtBorrados.Columns.Contains("IDObra") Then
+        Dim dtObra As DataTable = dtBorrados.Clone
+        For Each rowDeleted As DataRow In dtBorrados.Rows
+          If rowDeleted("IDObra") = IDObra Then dtObra.ImportRow(rowDeleted)
+        Next
+        If dtObra.Rows.Count > 0 Then upData.DeletedData(strBotesName) = dtObra
+      End If
+    Next
   End Sub
 
 End Class
