@@ -721,8 +721,8 @@ Public Class ProcesoObraPresup
                             doc.RecalcularSecuenciaMateriales = True
                         End If
                         If Nz(dr("ImpPresupMatA"), Nothing) <> Nz(dr("ImpPresupMatA", DataRowVersion.Original), Nothing) Or _
-                           Nz(dr("ImpPresupMatVentaA"), Nothing) <> dr("ImpPresupMatVentaA", DataRowVersion.Original) Or _
-                           Nz(dr("QPresup"), Nothing) <> dr("QPresup", DataRowVersion.Original) Then
+                           Nz(dr("ImpPresupMatVentaA"), Nothing) <> Nz(dr("ImpPresupMatVentaA", DataRowVersion.Original), Nothing) Or _
+                           Nz(dr("QPresup"), Nothing) <> Nz(dr("QPresup", DataRowVersion.Original), Nothing) Then
                             bRecalcularImportes = True
                         End If
 
@@ -760,7 +760,7 @@ Public Class ProcesoObraPresup
                 End If
 
                 If bRecalcularImportes Then
-                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtMateriales.TableName, dr("IDTrabajoPresup"))
+                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtMateriales.TableName, dr("IDTrabajoPresup", If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
 
                     ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datosRecalculo, services)
 
@@ -805,8 +805,8 @@ Public Class ProcesoObraPresup
                         ' For labour, a change in hours counts as an amount change, in the
                         ' same way that quantity does for materials.
                         If Nz(dr("ImpPresupModA"), Nothing) <> Nz(dr("ImpPresupModA", DataRowVersion.Original), Nothing) Or _
-                           Nz(dr("ImpPresupModVentaA"), Nothing) <> dr("ImpPresupModVentaA", DataRowVersion.Original) Or _
-                           Nz(dr("HorasPresupMod"), Nothing) <> dr("HorasPresupMod", DataRowVersion.Original) Then
+                           Nz(dr("ImpPresupModVentaA"), Nothing) <> Nz(dr("ImpPresupModVentaA", DataRowVersion.Original), Nothing) Or _
+                           Nz(dr("HorasPresupMod"), Nothing) <> Nz(dr("HorasPresupMod", DataRowVersion.Original), Nothing) Then
                             bRecalcularImportes = True
                         End If
 
@@ -839,7 +839,7 @@ Public Class ProcesoObraPresup
                 End If
 
                 If bRecalcularImportes Then
-                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtMod.TableName, dr("IDTrabajoPresup"))
+                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtMod.TableName, dr("IDTrabajoPresup", If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
 
                     ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datosRecalculo, services)
 
@@ -882,8 +882,8 @@ Public Class ProcesoObraPresup
 
                         ' For centres, a change in hours counts as an amount change.
                         If Nz(dr("ImpPresupCentroA"), Nothing) <> Nz(dr("ImpPresupCentroA", DataRowVersion.Original), Nothing) Or _
-                           Nz(dr("ImpPresupCentroVentaA"), Nothing) <> dr("ImpPresupCentroVentaA", DataRowVersion.Original) Or _
-                           Nz(dr("HorasPresupCentro"), Nothing) <> dr("HorasPresupCentro", DataRowVersion.Original) Then
+                           Nz(dr("ImpPresupCentroVentaA"), Nothing) <> Nz(dr("ImpPresupCentroVentaA", DataRowVersion.Original), Nothing) Or _
+                           Nz(dr("HorasPresupCentro"), Nothing) <> Nz(dr("HorasPresupCentro", DataRowVersion.Original), Nothing) Then
                             bRecalcularImportes = True
                         End If
 
@@ -916,7 +916,7 @@ Public Class ProcesoObraPresup
                 End If
 
                 If bRecalcularImportes Then
-                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtCentros.TableName, dr("IDTrabajoPresup"))
+                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtCentros.TableName, dr("IDTrabajoPresup", If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
 
                     ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datosRecalculo, services)
 
@@ -939,6 +939,7 @@ Public Class ProcesoObraPresup
             Dim datosRecalculo As GeneralObras.DatosRecalcularImportes
             For Each dr In r
 
+                bRecalcularImportes = False
                 ' Expense lines set no sequence flag; RecalcularSecuencias handles only jobs,
                 ' materials, labour and centres.
                 If Not dr.RowState = DataRowState.Deleted Then
@@ -951,8 +952,8 @@ Public Class ProcesoObraPresup
                         ' For expenses, toggling AplicarQ changes the amounts, because it
                         ' decides whether the line follows the job quantity.
                         If Nz(dr("ImpPresupGastoA"), Nothing) <> Nz(dr("ImpPresupGastoA", DataRowVersion.Original), Nothing) Or _
-                            Nz(dr("ImpPresupGastoVentaA"), Nothing) <> dr("ImpPresupGastoVentaA", DataRowVersion.Original) Or _
-                            Nz(dr("AplicarQ"), Nothing) <> dr("AplicarQ", DataRowVersion.Original) Then
+                            Nz(dr("ImpPresupGastoVentaA"), Nothing) <> Nz(dr("ImpPresupGastoVentaA", DataRowVersion.Original), Nothing) Or _
+                            Nz(dr("AplicarQ"), Nothing) <> Nz(dr("AplicarQ", DataRowVersion.Original), Nothing) Then
                             bRecalcularImportes = True
                         End If
                     End If
@@ -961,7 +962,7 @@ Public Class ProcesoObraPresup
                 End If
 
                 If bRecalcularImportes Then
-                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtGastos.TableName, dr("IDTrabajoPresup"))
+                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtGastos.TableName, dr("IDTrabajoPresup", If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
 
                     ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datosRecalculo, services)
 
@@ -984,6 +985,7 @@ Public Class ProcesoObraPresup
             Dim datosRecalculo As GeneralObras.DatosRecalcularImportes
             For Each dr In r
 
+                bRecalcularImportes = False
                 If dr.RowState = DataRowState.Added Then
 
                     If Nz(dr("ImpPresupVariosA"), 0) <> 0 Or Nz(dr("ImpPresupVariosVentaA"), 0) <> 0 Then
@@ -993,15 +995,17 @@ Public Class ProcesoObraPresup
                     ' Other lines, like expenses, react to amount or AplicarQ changes and set
                     ' no sequence flag.
                     If Nz(dr("ImpPresupVariosA"), Nothing) <> Nz(dr("ImpPresupVariosA", DataRowVersion.Original), Nothing) Or _
-                        Nz(dr("ImpPresupVariosVentaA"), Nothing) <> dr("ImpPresupVariosVentaA", DataRowVersion.Original) Or _
-                        Nz(dr("AplicarQ"), Nothing) <> dr("AplicarQ", DataRowVersion.Original) Then
+                        Nz(dr("ImpPresupVariosVentaA"), Nothing) <> Nz(dr("ImpPresupVariosVentaA", DataRowVersion.Original), Nothing) Or _
+                        Nz(dr("AplicarQ"), Nothing) <> Nz(dr("AplicarQ", DataRowVersion.Original), Nothing) Then
                         bRecalcularImportes = True
                     End If
+                Else
+                    bRecalcularImportes = True
                 End If
 
 
                 If bRecalcularImportes Then
-                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtVarios.TableName, dr("IDTrabajoPresup"))
+                    datosRecalculo = New GeneralObras.DatosRecalcularImportes(doc, doc.dtVarios.TableName, dr("IDTrabajoPresup", If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
 
                     ProcessServer.ExecuteTask(Of GeneralObras.DatosRecalcularImportes)(AddressOf GeneralObras.ConfigurarRecalculoImportes, datosRecalculo, services)
 
@@ -1024,6 +1028,7 @@ Public Class ProcesoObraPresup
             Dim datosRecalculo As GeneralObras.DatosRecalcularImportes
             For Each dr In r
 
+                bRecalcularImportes = False
                 If dr.RowState = DataRowState.Added Then
 
                     If Nz(dr("ImpPresupQTrabajoA"), 0) <> 0 Or Nz(dr("ImpPresupQTrabajoVentaA"), 0) <> 0 Then
@@ -1031,7 +1036,7 @@ Public Class ProcesoObraPresup
                     End If
                 ElseIf dr.RowState = DataRowState.Modified Then
                     If Nz(dr("ImpPresupQTrabajoA"), Nothing) <> Nz(dr("ImpPresupQTrabajoA", DataRowVersion.Original), Nothing) Or _
-                        Nz(dr("ImpPresupQTrabajoVentaA"), Nothing) <> dr("ImpPresupQTrabajoVentaA", DataRowVersion.Original) Then
+                        Nz(dr("ImpPresupQTrabajoVentaA"), Nothing) <> Nz(dr("ImpPresupQTrabajoVentaA", DataRowVersion.Original), Nothing) Then
                         bRecalcularImportes = True
                     End If
                     ' A change of TipoLinea alone is enough to recalculate the job.
@@ -1075,6 +1080,7 @@ Public Class ProcesoObraPresup
             Dim DatosActualizarMedicionEnTrabajo As dataActualizarMedicionEnTrabajo
             For Each dr In r
 
+                bRecalcularImportes = False
                 If dr.RowState = DataRowState.Added Then
 
                     If Nz(dr("Total"), 0) <> 0 Then
