@@ -108,8 +108,8 @@ Public Class TareaPredefinida
                     dInicio = DateAdd(interval, drAux("Periodo"), dInicio)
                 Next
             Else
-                For i As Integer = _int To -1 Step -1
-                    If i <> _int Then
+                For i As Integer = Math.Min(_int, -1) To -1
+                    If i <> Math.Min(_int, -1) Then
                         _data.FechaTarea = dInicio
                     End If
                     drNuevaTarea = Engine.BE.BusinessProcesses.ProcessServer.ExecuteTask(Of ObraTarea.dataNuevaTareaPredefinida, DataRow)(AddressOf ObraTarea.NuevaTareaPredefinida, _data, services)
