@@ -122,9 +122,8 @@ Public Class TraspasoMaquina
 						drAux("TipoFactAlquiler") = drMatRet("TipoFactAlquiler")
 						drAux("Lote") = drRowAux("Lote")
 						drAux("SeguimientoTarifa") = drMatRet("SeguimientoTarifa")
-						' This carries over the source line's own origin value, not the source
-						' line's IDLineaMaterial.
-						drAux("IDLineaMaterialOrigen") = drMatRet("IDLineaMaterialOrigen")
+						' This links the new line to the source line's IDLineaMaterial.
+						drAux("IDLineaMaterialOrigen") = drMatRet("IDLineaMaterial")
 
 						dt.Rows.Add(drAux)
 
