@@ -131,7 +131,7 @@ Partial Public Class General
                     intDias = dias.Days
 
                     Dim num As Integer = intDias \ data.Dias
-                    Return fecha.AddDays(num * data.Dias)
+                    Return fecha.AddDays(-num * data.Dias)
                 End If
         End Select
     End Function
