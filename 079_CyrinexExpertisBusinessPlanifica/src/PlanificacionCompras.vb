@@ -31,13 +31,16 @@ Partial Public Class PlanificacionCompras
         Dim oParamCompras As New Parametro
 
         System.Threading.Thread.CurrentThread.Priority = CType(oParamCompras.PrioridadEjecucionMRP, System.Threading.ThreadPriority)
+        Try
 
         ProcessServer.ExecuteTask(Of Object)(AddressOf ReconstruirPlan, Nothing, services)
         ProcessServer.ExecuteTask(Of Boolean)(AddressOf ProcesoPlanificacionCompras, False, services)
         Dim oAppSvc As New ApplicationService
         oAppSvc.UpdateHistoryMessage("Fin de proceso de Planificación de Compras")
 
-        System.Threading.Thread.CurrentThread.Priority = Threading.ThreadPriority.Normal
+        Finally
+            System.Threading.Thread.CurrentThread.Priority = Threading.ThreadPriority.Normal
+        End Try
     End Sub
 
     <Task()> Public Shared Sub ReconstruirPlan(ByVal data As Object, ByVal services As ServiceProvider)
@@ -694,7 +697,7 @@ Partial Public Class PlanificacionCompras
                     End If
                 Else
                     If ArtInfo.Fantasma Then
-                        Nivel.Plazo = 0
+                        Nivel.Plazo = NivelPadre.Plazo
                     Else
                         Nivel.Plazo = ArtInfo.PlazoFabricacion + NivelPadre.Plazo
                     End If
@@ -920,7 +923,7 @@ Partial Public Class PlanificacionCompras
 
         'Almacenar datos del grupo
         Dim oArg2 As New DataAnotarGrupo(dtAgrup, CantIC, SS, Stock, ValCanSol, Lote, CantBr, Devolucion, GrupoN, strOldArt, FechaI, gIDUsuario, drR, cc)
-        ProcessServer.ExecuteTask(Of DataAnotarGrupo)(AddressOf AnotarGrupo, oArg2, services)
+        If NumReg <> 0 Then ProcessServer.ExecuteTask(Of DataAnotarGrupo)(AddressOf AnotarGrupo, oArg2, services)
 
         'Bórramos las necesidades de compra antes de proceder a volcar los datos.
         AdminData.Execute("DELETE tbPlanifNecesidadesCompra WHERE " & AdminData.ComposeFilter(data.FilNec), ExecuteCommand.Execute, False)
@@ -1116,9 +1119,9 @@ Partial Public Class PlanificacionCompras
             Dim ogIDUsuario As Guid = AdminData.GetSessionInfo.UserID
             'Recogemos la Lista de elementos creados durante el proceso MRP
             Dim oProcessInfo As ProcessInfoPlanCompras = services.GetService(Of ProcessInfoPlanCompras)()
+            'Reiniciamos la lista para retornar las lineas encontradas durante el proceso
+            oProcessInfo.List.Clear()
             For Each drIDSolicitud As String In data
-                'Reiniciamos la lista para retornar las lineas encontradas durante el proceso
-                oProcessInfo.List.Clear()
                 'Especificamos el tipo de inserción que vamos a realizar
                 Dim oData As New DataActuaTablaPlanCompras(TipoInsertCompra.SolicitudCompra, ogIDUsuario, 0, drIDSolicitud)
                 ProcessServer.ExecuteTask(Of DataActuaTablaPlanCompras)(AddressOf ActualizacionTablaPlanCompras, oData, services)
@@ -1138,9 +1141,9 @@ Partial Public Class PlanificacionCompras
             Dim ogIDUsuario As Guid = AdminData.GetSessionInfo.UserID
             'Recogemos la Lista de elementos creados durante el proceso MRP
             Dim oProcessInfo As ProcessInfoPlanCompras = services.GetService(Of ProcessInfoPlanCompras)()
+            'Reiniciamos la lista para retornar las lineas encontradas durante el proceso
+            oProcessInfo.List.Clear()
             For Each drIDProgramaCompra As String In data
-                'Reiniciamos la lista para retornar las lineas encontradas durante el proceso
-                oProcessInfo.List.Clear()
                 'Especificamos el tipo de inserción que vamos a realizar
                 Dim oData As New DataActuaTablaPlanCompras(TipoInsertCompra.ProgramaCompra, ogIDUsuario, 0, drIDProgramaCompra)
                 ProcessServer.ExecuteTask(Of DataActuaTablaPlanCompras)(AddressOf ActualizacionTablaPlanCompras, oData, services)
@@ -1163,9 +1166,9 @@ Partial Public Class PlanificacionCompras
             Dim ogIDUsuario As Guid = AdminData.GetSessionInfo.UserID
             'Recogemos la Lista de elementos creados durante el proceso MRP
             Dim oProcessInfo As ProcessInfoPlanCompras = services.GetService(Of ProcessInfoPlanCompras)()
+            'Reiniciamos la lista para retornar las lineas encontradas durante el proceso
+            oProcessInfo.List.Clear()
             For Each oDatId As CreateElement In data
-                'Reiniciamos la lista para retornar las lineas encontradas durante el proceso
-                oProcessInfo.List.Clear()
                 'Especificamos el tipo de inserción que vamos a realizar
                 Dim oData As New DataActuaTablaPlanCompras(TipoInsertCompra.OrdenCompra, ogIDUsuario, 0, oDatId.NElement, oDatId.IDElement)
                 ProcessServer.ExecuteTask(Of DataActuaTablaPlanCompras)(AddressOf ActualizacionTablaPlanCompras, oData, services)
