@@ -28,6 +28,7 @@ Partial Public Class PlanificacionFabricacion
     ''' </summary>
     <Task()> Public Shared Sub LanzamientoPlanificacion(ByVal data As Object, ByVal services As ServiceProvider)
         System.Threading.Thread.CurrentThread.Priority = New Parametro().PrioridadEjecucionMRP
+        Try
 
         ProcessServer.ExecuteTask(Of Object)(AddressOf ReconstruirPlan, Nothing, services)
 
@@ -36,7 +37,9 @@ Partial Public Class PlanificacionFabricacion
         ProcessServer.ExecuteTask(Of Boolean)(AddressOf ProcesoPlanificacionFabricacion, False, services)
         Dim aplicationSvc As New ApplicationService
         aplicationSvc.UpdateHistoryMessage("Fin de proceso de Planificación de Producción")
-        System.Threading.Thread.CurrentThread.Priority = Threading.ThreadPriority.Normal
+        Finally
+            System.Threading.Thread.CurrentThread.Priority = Threading.ThreadPriority.Normal
+        End Try
     End Sub
 
     ''' <summary>
@@ -667,9 +670,9 @@ Partial Public Class PlanificacionFabricacion
                         End If
                     Else
                         If ArticuloInfo.Fantasma Then
-                            ' A phantom item gets 0, not its parent's time plus its own. Its
-                            ' children then add up from 0 instead of from the parent's time.
-                            nivelEstructuraNew.Plazo = 0
+                            ' A phantom item adds no time of its own and passes on its parent's
+                            ' time, so its children add up from the parent's time.
+                            nivelEstructuraNew.Plazo = nivelOrigen.Plazo
                         Else
                             nivelEstructuraNew.Plazo = ArticuloInfo.PlazoFabricacion + nivelOrigen.Plazo
                         End If
@@ -1025,8 +1028,10 @@ Partial Public Class PlanificacionFabricacion
         End If
 
         ' Closes the last open group.
-        pdrAnotar = New DataAnotarGrupo(strIDArticulo, dtNecesidadesAgrup, dblCantidadNeta, dblStockSeg, StockI, dblStockT, dblLote, dblCantidad, dblEnCurso, IDGrupo, datFechaNecesidad, dblPorcRechazo, dtCal, IDUsuario)
-        ProcessServer.ExecuteTask(Of DataAnotarGrupo)(AddressOf AnotarGrupo, pdrAnotar, services)
+        If intContador > 0 Then
+            pdrAnotar = New DataAnotarGrupo(strIDArticulo, dtNecesidadesAgrup, dblCantidadNeta, dblStockSeg, StockI, dblStockT, dblLote, dblCantidad, dblEnCurso, IDGrupo, datFechaNecesidad, dblPorcRechazo, dtCal, IDUsuario)
+            ProcessServer.ExecuteTask(Of DataAnotarGrupo)(AddressOf AnotarGrupo, pdrAnotar, services)
+        End If
 
         ' The needs matching the same filter are deleted before the updated table, now holding
         ' IDGrupo, is bulk-copied back. Reversing the order would double the rows.
