@@ -75,7 +75,7 @@ Public Class OFControlDudosa
                             If Not dtIncidencia.Rows(0)("Cerrada") Then
                                 ApplicationService.GenerateError("La incidencia | asociada a la operación de dudosas no está cerrada.", Quoted(dtIncidencia.Rows(0)("IDIncidencia")))
                             Else
-                                bo.Delete(dtOpFpI)
+                                bo.Delete(dtIncidencia)
                             End If
                         End If
                     End If
@@ -137,10 +137,10 @@ Public Class OFControlDudosa
     End Function
 
     <Task()> Public Shared Sub CambioFactor(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
-        ' A null or zero factor is replaced by 1 before it is used as a divisor. The result is
+        ' A null or zero factor is replaced by 1 before it is used as a multiplier. The result is
         ' rounded to 2 decimals.
         If Nz(data.Value, 0) = 0 Then data.Value = 1
-        data.Current("QDudosa") = xRound(data.Current("QDudosaUdProduccion") / data.Value, 2)
+        data.Current("QDudosa") = xRound(data.Current("QDudosaUdProduccion") * data.Value, 2)
     End Sub
 
     <Task()> Public Shared Sub CambioQDudosaProduccion(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
