@@ -70,7 +70,7 @@ Public Class OFControlRechazo
                 oData.GestionRechazadas = True
                 oData.EsBorrado = True
                 ' A negative amount tells the stock update to return the deleted rejection.
-                oData.QRechazada = -data("QRechazada")
+                oData.QRechazada = -dr("QRechazada")
                 oData.OFCompletaOrigen = IIf(oTb.Rows(0)!ControlOFCompleta, True, False)
 
                 ProcessServer.ExecuteTask(Of DataControlProduccion, ControlProduccionUpdateData)(AddressOf StockControlProduccion.ActualizarStockProduccion, oData, services)
@@ -91,9 +91,9 @@ Public Class OFControlRechazo
     End Function
 
     <Task()> Public Shared Sub CambioFactorProduc(ByVal data As Engine.BE.BusinessRuleData, ByVal services As ServiceProvider)
-        ' A missing or zero factor is taken as 1 to avoid dividing by zero.
+        ' A missing or zero factor is taken as 1.
         If Nz(data.Value, 0) = 0 Then data.Value = 1
-        data.Current("QRechazada") = xRound(Nz(data.Current("QRechazadaUdProduccion"), 0) / data.Value, 2)
+        data.Current("QRechazada") = xRound(Nz(data.Current("QRechazadaUdProduccion"), 0) * data.Value, 2)
     End Sub
 
     ''' <summary>
