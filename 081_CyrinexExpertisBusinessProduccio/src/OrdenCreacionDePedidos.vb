@@ -88,7 +88,7 @@ Public Class OrdenCreacionDePedidos
                         ' Once an order's ID is in the list, later matching lines skip adding
                         ' its QEnFabrica. Only orders with QEnFabrica above 0 are ever listed.
                         If Length(str) <> 0 Then
-                            If InStr(str, CType(dr("IDOrden"), String), CompareMethod.Text) <> 0 Then
+                            If InStr("," & str & ",", "," & CType(dr("IDOrden"), String) & ",", CompareMethod.Text) <> 0 Then
                                 blnCalculado = True
                             Else
                                 blnCalculado = False
