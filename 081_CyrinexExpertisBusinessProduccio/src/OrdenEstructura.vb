@@ -319,8 +319,8 @@ Public Class OrdenEstructura
                 dTab.Rows(dTab.Rows.Count - 1)("QNecesidadNeta") = dTab.Rows(dTab.Rows.Count - 1)("QPedidos") + Nz(dTab.Rows(dTab.Rows.Count - 1)("QStocks"), 0) - dTab.Rows(dTab.Rows.Count - 1)("QNecesidad")
                 dTab.Rows(dTab.Rows.Count - 1)("QDisponible") = Nz(dTab.Rows(dTab.Rows.Count - 1)("QStocks"), 0) - dTab.Rows(dTab.Rows.Count - 1)("QNecesidad")
             Next
-            Return dTab
         End If
+        Return dTab
     End Function
 
     <Serializable()> _
