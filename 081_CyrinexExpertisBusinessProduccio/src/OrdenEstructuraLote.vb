@@ -119,7 +119,7 @@ Public Class OrdenEstructuraLote
             For Each dr As DataRow In data.Rows
                 Dim curFilter As New Engine.Filter
                 curFilter.Add(New NumberFilterItem("IDOrdenEstructura", dr("IDOrdenEstructura")))
-                curFilter.Add("LoteInicial", dr("Lote"))
+                curFilter.Add("LoteInicial", dr("LoteInicial"))
                 curFilter.Add("UbicacionInicial", dr("Ubicacion"))
                 Dim dtOrdenEstructuraLote As DataTable = cls.Filter(curFilter)
                 If dtOrdenEstructuraLote.Rows.Count = 0 Then
