@@ -104,17 +104,21 @@ Public Class OrdenFabricacion
                 End If
                 data.Current("NivelPlano") = dt.Rows(0)("NivelPlano")
                 ' The flag chooses between structure type and specific structure. Only one
-                ' field is written, and CheckGeneralValues rejects rows where both end up
-                ' filled.
+                ' field is filled and the other is cleared, and CheckGeneralValues rejects
+                ' rows where both end up filled.
                 If CBool(dt.Rows(0)("TipoEstructura")) Then
                     data.Current("IDTipoEstructura") = dt.Rows(0)("IDTipoEstructura")
+                    data.Current("IdEstructura") = Nothing
                 Else
                     data.Current("IdEstructura") = dt.Rows(0)("IdEstructura")
+                    data.Current("IDTipoEstructura") = Nothing
                 End If
                 If CBool(dt.Rows(0)("TipoRuta")) Then
                     data.Current("IDTipoRuta") = dt.Rows(0)("IDTipoRuta")
+                    data.Current("IdRuta") = Nothing
                 Else
                     data.Current("IdRuta") = dt.Rows(0)("IdRuta")
+                    data.Current("IDTipoRuta") = Nothing
                 End If
 
                 ' -> Buscando un almacén predeterminado
@@ -432,6 +436,14 @@ Public Class OrdenFabricacion
 
         If data.FechaInicio Then
             Dia = Dia - data.Plazo
+            While Dia < 1
+                Mes = Mes - 1
+                If Mes < 1 Then
+                    Mes = 12
+                    Ano = Ano - 1
+                End If
+                Dia = Dia + Date.DaysInMonth(Ano, Mes)
+            End While
         Else
             Dia = Dia + data.Plazo
         End If
@@ -752,15 +764,17 @@ Public Class OrdenFabricacion
                         ' -> Cálculo de las cantidades en curso
                         Dim f As New Filter
                         f.Add(New InListFilterItem("IDOrden", Split(ListaIDOrden, ","), FilterType.Numeric))
-                        dtEnCurso = New DataEngine().Filter("vNegDatosValoracionEnCurso", f)
+                        Dim dtEnCursoLote As DataTable = New DataEngine().Filter("vNegDatosValoracionEnCurso", f)
+                        If dtEnCurso Is Nothing Then dtEnCurso = dtEnCursoLote Else dtEnCurso.Merge(dtEnCursoLote)
                         ' -> Datatable con los materiales a imputar
-                        dtMaterialesAImputar = New DataEngine().Filter("vNegDatosValoracionEnCursoMateriales", f)
+                        Dim dtMaterialesLote As DataTable = New DataEngine().Filter("vNegDatosValoracionEnCursoMateriales", f)
+                        If dtMaterialesAImputar Is Nothing Then dtMaterialesAImputar = dtMaterialesLote Else dtMaterialesAImputar.Merge(dtMaterialesLote)
                     End If
                     Intentos += 1
                     ListaIDOrden = String.Empty
                     NumIDordenes = 0
                     ' -> Optimizaciones para órdenes muy grandes
-                    If 1000 > (DtOrden.Rows.Count / (1 + Intentos)) Then TopeIDordenes = DtOrden.Rows.Count - 1000
+                    If 1000 > (DtOrden.Rows.Count - 1000 * Intentos) Then TopeIDordenes = DtOrden.Rows.Count - 1000 * Intentos
                 End If
             Next
 
