@@ -58,7 +58,7 @@ Public Class OrdenFabricacionInfo
         End If
 
         If IsNothing(dt) OrElse dt.Rows.Count = 0 Then
-            ApplicationService.GenerateError("La Orden de Fabricación | no existe.", Quoted(CStr(PrimaryKey(0))))
+            ApplicationService.GenerateError("La Orden de Fabricación | no existe.", Quoted(If(IsNothing(PrimaryKey) OrElse PrimaryKey.Length = 0, String.Empty, CStr(PrimaryKey(0)))))
         Else
             ' Only the first returned row is copied into the fields.
             Fill(dt.Rows(0))
