@@ -248,7 +248,7 @@ Public Class OrdenRuta
           data.Current("TiempoPrep") = dt.Rows(0)("TiempoPrep")
           data.Current("UDTiempoPrep") = dt.Rows(0)("UDTiempoPrep")
           data.Current("TiempoEjecUnit") = dt.Rows(0)("TiempoEjecUnit")
-          data.Current("UDTiempoEjecUnit") = dt.Rows(0)("UDTiempoEjec")
+          data.Current("UDTiempoEjec") = dt.Rows(0)("UDTiempoEjec")
           data.Current("CantidadTiempo") = dt.Rows(0)("CantidadTiempo")
           data.Current("UDTiempo") = dt.Rows(0)("UdTiempo")
           data.Current("IDUdProduccion") = dt.Rows(0)("IDUdProduccion")
