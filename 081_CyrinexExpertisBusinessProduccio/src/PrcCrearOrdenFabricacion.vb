@@ -81,7 +81,7 @@ Public Class PrcCrearOrdenFabricacion
 
     Protected Overrides Function OnException(ByVal exceptionArgs As ProcessExceptionArgs) As OnExceptionBehaviour
 
-        ProcessServer.ExecuteTask(Of Boolean)(AddressOf General.Comunes.RollbackTransaction, True, New ServiceProvider)
+        ProcessServer.ExecuteTask(Of Boolean)(AddressOf General.Comunes.RollbackTransaction, True, exceptionArgs.Services)
 
         Dim Log As General.LogProcess = exceptionArgs.Services.GetService(Of General.LogProcess)()
         ' This grows Errors by one slot. With a length of 2 the ReDim gives 0 To 2, and the new
