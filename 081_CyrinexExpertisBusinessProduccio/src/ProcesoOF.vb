@@ -115,7 +115,7 @@ Public Class ProcesoOF
         ' Identificador de Estructura de la Orden de Fabricacion
         Dim dtComponentes As DataTable = doc.dtComponentes.GetChanges(DataRowState.Added)
         If Not doc.dtComponentes Is Nothing AndAlso Not dtComponentes Is Nothing AndAlso dtComponentes.Rows.Count > 0 Then
-            Dim aDatos As DataRow() = doc.dtComponentes.GetChanges(DataRowState.Added).Select
+            Dim aDatos As DataRow() = doc.dtComponentes.Select(Nothing, Nothing, DataViewRowState.Added)
             Dim dr As DataRow
             For Each dr In aDatos
                 If Length(dr("IDOrdenEstructura")) = 0 Then
@@ -127,7 +127,7 @@ Public Class ProcesoOF
         ' Identificador de Ruta de la Orden de Fabricacion
         Dim dtRutas As DataTable = doc.dtRutas.GetChanges(DataRowState.Added)
         If Not doc.dtRutas Is Nothing AndAlso Not dtRutas Is Nothing AndAlso dtRutas.Rows.Count > 0 Then
-            Dim aDatos As DataRow() = doc.dtRutas.GetChanges(DataRowState.Added).Select
+            Dim aDatos As DataRow() = doc.dtRutas.Select(Nothing, Nothing, DataViewRowState.Added)
             Dim dr As DataRow
             For Each dr In aDatos
                 If Length(dr("IDOrdenRuta")) = 0 Then
@@ -139,7 +139,7 @@ Public Class ProcesoOF
         ' Identificador de Utillaje de la Orden de Fabricacion
         Dim dtUtillajes As DataTable = doc.dtUtillajes.GetChanges(DataRowState.Added)
         If Not doc.dtUtillajes Is Nothing AndAlso Not dtUtillajes Is Nothing AndAlso dtUtillajes.Rows.Count > 0 Then
-            Dim aDatos As DataRow() = doc.dtUtillajes.GetChanges(DataRowState.Added).Select
+            Dim aDatos As DataRow() = doc.dtUtillajes.Select(Nothing, Nothing, DataViewRowState.Added)
             Dim dr As DataRow
             For Each dr In aDatos
                 If Length(dr("IDOrdenRutaUtillaje")) = 0 Then
@@ -151,7 +151,7 @@ Public Class ProcesoOF
         ' Identificador de Origen de la Orden de Fabricacion
         Dim dtOrigenes As DataTable = doc.dtOrigenes.GetChanges(DataRowState.Added)
         If Not doc.dtOrigenes Is Nothing AndAlso Not dtOrigenes Is Nothing AndAlso dtOrigenes.Rows.Count > 0 Then
-            Dim aDatos As DataRow() = doc.dtOrigenes.GetChanges(DataRowState.Added).Select
+            Dim aDatos As DataRow() = doc.dtOrigenes.Select(Nothing, Nothing, DataViewRowState.Added)
             Dim dr As DataRow
             For Each dr In aDatos
                 If Length(dr("IDOrdenOrigen")) = 0 Then
@@ -468,7 +468,7 @@ Public Class ProcesoOF
     ''' stored rows reach the database.
     ''' </summary>
     <Task()> Public Shared Sub LimpiarOperaciones(ByVal doc As DocumentoOF, ByVal services As ServiceProvider)
-        If doc.dtComponentes.Rows.Count > 0 Then
+        If doc.dtRutas.Rows.Count > 0 Then
             Dim dtDelete As DataTable = doc.dtRutas.Clone
             ' ToList takes a snapshot, so deleting rows inside the loop does not disturb the
             ' enumeration.
@@ -608,7 +608,7 @@ Public Class ProcesoOF
     ''' tooling.
     ''' </summary>
     <Task()> Public Shared Sub LimpiarUtillajes(ByVal doc As DocumentoOF, ByVal services As ServiceProvider)
-        If doc.dtComponentes.Rows.Count > 0 Then
+        If doc.dtUtillajes.Rows.Count > 0 Then
             Dim dtDelete As DataTable = doc.dtUtillajes.Clone
             Dim aDr As List(Of DataRow) = doc.dtUtillajes.AsEnumerable.Where(Function(c) Not c.IsNull("IDOrden") AndAlso c("IDOrden") = doc.HeaderRow("IDOrden")).ToList
 
@@ -712,7 +712,7 @@ Public Class ProcesoOF
         ' Establece un Factor de 1 por defecto
         Dim dtComponentes As DataTable = doc.dtComponentes.GetChanges(DataRowState.Added)
         If Not doc.dtComponentes Is Nothing AndAlso Not dtComponentes Is Nothing AndAlso dtComponentes.Rows.Count > 0 Then
-            Dim aDatos As DataRow() = doc.dtComponentes.GetChanges(DataRowState.Added).Select
+            Dim aDatos As DataRow() = doc.dtComponentes.Select(Nothing, Nothing, DataViewRowState.Added)
             Dim dr As DataRow
             For Each dr In aDatos
                 If Length(dr("Factor")) = 0 Then
@@ -1458,13 +1458,16 @@ Public Class ProcesoOF
         End If
 
         If data.FechaInicio Then
-            vDiaD = vDiaD - data.Plazo
+            ddm = data.Fecha.AddDays(-data.Plazo)
         Else
-            vDiaD = vDiaD + data.Plazo
+            ddm = data.Fecha.AddDays(data.Plazo)
         End If
+        vDiaD = ddm.Day
+        vMesD = ddm.Month
+        vAnoD = ddm.Year
 
-        ' Day overflow is handled as though every month had 31 days, and only one rollover is
-        ' applied. Example: 28 Jan plus 12 gives day 40, which becomes day 9 of February.
+        ' The day, month and year come from calendar arithmetic, so the day is always valid
+        ' for its month. Example: 28 Jan plus 12 gives 9 February.
         If vDiaD > 31 Then
             vDiaD = vDiaD - 31
             vMesD = vMesD + 1
