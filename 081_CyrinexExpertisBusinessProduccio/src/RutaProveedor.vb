@@ -68,7 +68,7 @@ Public Class RutaProveedor
         ElseIf Nz(data("Principal"), False) Then
             ' Only the first stored main row is cleared, and it is saved at once, separately
             ' from this row.
-            If data("IDProveedor") <> dt.Rows(0)("IDProveedor") Then
+            If data("IDProveedor") <> dt.Rows(0)("IDProveedor") OrElse data("IDCentro") <> dt.Rows(0)("IDCentro") Then
                 dt.Rows(0)("Principal") = False
                 UpdateTable(dt)
             End If
