@@ -686,9 +686,9 @@ Partial Public Class StockControlProduccion
             Loop While True
 
             ' Second walk, starting at IDOrdenRutaOriginal. It subtracts the report's original
-            ' increments along that chain. It runs whenever the first walk stopped on an id
-            ' other than IDOrdenRutaOriginal.
-            If nIdOrdenRuta <> data.IDOrdenRutaOriginal Then
+            ' increments along that chain. It runs whenever those were kept, that is when the
+            ' sequence changed and the first walk added the whole current quantities.
+            If data.IDOrdenRutaOriginal <> 0 Then
                 nIdOrdenRuta = data.IDOrdenRutaOriginal
                 Do
                     data.Operacion = Nothing
@@ -977,15 +977,17 @@ Partial Public Class StockControlProduccion
                             ' comprobamos si hay que crear la no conforme
                             If data.IncQDudosa <> 0 Then
                                 dr = ProcessServer.ExecuteTask(Of DataControlProduccion, DataRow)(AddressOf NuevaOperacionFueraDeProceso, data, services)
-                                If Not dr Is Nothing Then dt2.ImportRow(dr)
+                                If Not dr Is Nothing Then
+                                    dt2.ImportRow(dr)
 
-                                ' grabamos las incidencias internas
-                                DataActIncIntOFPro = New DataActualizarIncidencias(dt2.Rows(0), data.Operacion, data)
-                                ProcessServer.ExecuteTask(Of DataActualizarIncidencias)(AddressOf ActualizarIncidenciaInternaPorDudosas, DataActIncIntOFPro, services)
+                                    ' grabamos las incidencias internas
+                                    DataActIncIntOFPro = New DataActualizarIncidencias(dt2.Rows(0), data.Operacion, data)
+                                    ProcessServer.ExecuteTask(Of DataActualizarIncidencias)(AddressOf ActualizarIncidenciaInternaPorDudosas, DataActIncIntOFPro, services)
 
-                                ' The new non-conforming operation is imported before the
-                                ' current operation. Both are saved in the same update.
-                                dt.ImportRow(dt2.Rows(0))
+                                    ' The new non-conforming operation is imported before the
+                                    ' current operation. Both are saved in the same update.
+                                    dt.ImportRow(dt2.Rows(0))
+                                End If
                             End If
 
                             ' Tenemos que hacer un inser ya que puede no estar en la nueva estructura creada
