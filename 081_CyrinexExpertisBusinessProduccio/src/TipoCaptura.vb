@@ -98,11 +98,12 @@ Public Class TipoCaptura
                         End If
 
                     Else
-                        ' With neither IDRuta nor IDTipoRuta set, TipoProduccion stays Nothing
-                        ' and concatenates as empty. Every later column then starts two
-                        ' characters earlier.
+                        ' With neither IDRuta nor IDTipoRuta set, TipoProduccion is two spaces
+                        ' so that every later column keeps its position.
                         If Length(drOrden("IDTipoRuta")) > 0 Then
                             TipoProduccion = "0" + Strings.Right(drOrden("IDTipoRuta"), 1)
+                        Else
+                            TipoProduccion = Space(2)
                         End If
 
                     End If
