@@ -83,9 +83,11 @@ Public Class Graphics
 
         Dim dr As DataRow, TotalPersonas As Integer, Media As Double
 
-        ' On an empty table SUM yields DBNull, and the conversion raises an exception instead of
-        ' returning 0.
-        TotalPersonas = CType(DtDatos.Compute("SUM(Personas)", String.Empty), Integer)
+        ' On an empty table SUM yields DBNull, and the mean is returned as 0.
+        Dim SumaPersonas As Object = DtDatos.Compute("SUM(Personas)", String.Empty)
+        If IsDBNull(SumaPersonas) Then Return 0
+        TotalPersonas = CType(SumaPersonas, Integer)
+        If TotalPersonas = 0 Then Return 0
         Media = 0
         For Each dr In DtDatos.Select()
             Media += (dr("Personas") * dr("Edad"))
@@ -272,6 +274,7 @@ Public Class Graphics
                 Fil.Add("IDOficio", FilterOperator.Equal, 0)
 
                 DtEvalFact = ProcessServer.ExecuteTask(Of String, DataTable)(AddressOf ObtenerFactoresMaximos, data.IDEmpresa, services)
+                If DtEvalFact Is Nothing Then Return ResultEval
 
                 For Each DrFac In DtEvalFact.Select("", "IDFactor")
                     ' If several values match a factor, only the first is used.
