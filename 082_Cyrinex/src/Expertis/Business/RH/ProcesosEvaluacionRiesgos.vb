@@ -376,7 +376,7 @@ Public Class ProcesosEvaluacionRiesgos
 
         If dtSeccioOficioOrigen IsNot Nothing AndAlso dtSeccioOficioOrigen.Rows.Count > 0 Then
             'Primero buscamos la última revisión de la evaluación de Riesgos
-            IDEvpritaTecrigen = dtSeccioOficioOrigen.Rows(0)("IDEvalRevUltima")
+            If Not IsDBNull(dtSeccioOficioOrigen.Rows(0)("IDEvalRevUltima")) Then IDEvpritaTecrigen = dtSeccioOficioOrigen.Rows(0)("IDEvalRevUltima")
         End If
 
         'Obtenemos los datos del Operario Autor de la última revisión de la evaluación de Riesgos
