@@ -93,10 +93,13 @@ Public Class RHEmpresaRangoEdad
             For Each drContrato As DataRow In arrDr
                 ' Contracts without a birth date are left out of every range.
                 If Length(drContrato("FechaNacimiento")) > 0 Then
-                    ' DateDiff by year counts calendar years crossed, not birthdays. Someone born
-                    ' 15 Dec 1990 and counted for January 2020 gives 30, though they are still 29.
+                    ' DateDiff by year counts calendar years crossed, not birthdays, so one year is
+                    ' taken off when the birthday in the counted year falls after the counted date.
                     ' The value is in years despite the variable name.
-                    Dim dias As Integer = DateDiff(DateInterval.Year, CType(drContrato("FechaNacimiento"), Date), CType(1 & "/" & data.Mes & "/" & data.Año, Date))
+                    Dim fechaNac As Date = CType(drContrato("FechaNacimiento"), Date).Date
+                    Dim fechaRef As Date = CType(1 & "/" & data.Mes & "/" & data.Año, Date)
+                    Dim dias As Integer = DateDiff(DateInterval.Year, fechaNac, fechaRef)
+                    If fechaNac.AddYears(dias) > fechaRef Then dias -= 1
                     Dim IdRango As String = ProcessServer.ExecuteTask(Of Integer, String)(AddressOf RHRangoEdad.GetIdRango, dias, services)
 
                     ' Each contract adds one to its range's row, and the row is created with 1 on
