@@ -74,7 +74,7 @@ Namespace Expertis.Business.RH
             drOpe("IDOficio") = DBNull.Value
             drOpe("IDEmpresa") = ProcessServer.ExecuteTask(Of Object, String)(AddressOf RHEmpresa.GetEmpresaBaja, Nothing, services)
             drOpe("IDSeccion") = ProcessServer.ExecuteTask(Of Object, String)(AddressOf RHSeccion.GetSeccionBaja, Nothing, services)
-            UpdateTable(dr.Table)
+            UpdateTable(drOpe.Table)
 
         End Sub
 #End Region
@@ -537,12 +537,14 @@ Namespace Expertis.Business.RH
                     ' filtered.
                     dv = New DataView(dtContratosVigentes.Copy)
                     dv.RowFilter = New StringFilterItem("IDEmpresa", drCuadro("IDEmpresa")).Compose(New AdoFilterComposer)
+                    dv.Sort = "IDOperario"
+                    sIDOperarioAnte = String.Empty
 
                     If dv.Count > 0 Then
                         For Each drVista In dv
-                            ' An operator with several contracts is counted once only while their
-                            ' rows are next to each other. sIDOperarioAnte is not reset between
-                            ' companies, so it carries over from the previous company's last row.
+                            ' The view is sorted by IDOperario, so an operator with several
+                            ' contracts is counted once. sIDOperarioAnte is reset for each
+                            ' company.
                             If sIDOperarioAnte <> drVista("IDOperario") Then
                                 nOperarios += 1
 
@@ -605,8 +607,8 @@ Namespace Expertis.Business.RH
         <Task()> Public Shared Function GetAntiguedad(ByVal data As dataAntiguedad, ByVal services As BusinessProcesses.ServiceProvider) As DataTable
             Dim sCommand As String
             ' Single quotes in IDEmpresa are doubled so the string literal stays closed. The dates
-            ' are inserted as text in the current culture's short date format.
-            sCommand = "select * from fRHAntiguedad('" & Replace(data.IDEmpresa, "'", "''") & "' , '" & data.FechaDesde & "', '" & data.FechaHasta & "')"
+            ' are inserted as text in the yyyyMMdd HH:mm:ss format.
+            sCommand = "select * from fRHAntiguedad('" & Replace(data.IDEmpresa, "'", "''") & "' , '" & data.FechaDesde.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', '" & data.FechaHasta.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             Return CType(AdminData.Execute(sCommand, ExecuteCommand.ExecuteReader, False), DataTable)
 
         End Function
