@@ -86,7 +86,6 @@ Namespace Expertis.Business.RH
         ' when the contract has no termination date or cause.
         dr = BE.ApplyBusinessRule("IDOperario", data.IDOperario, dr)
         dt.Rows.Add(dr)
-        BusinessHelper.UpdateTable(dt)
         dt = BE.Update(dt)
         ' Key and number are read back from the row, because the rule, not the caller, sets the
         ' number.
