@@ -58,10 +58,10 @@ Public Class RHOperarioIT
             blnBuscarITsAbiertas = data("Abierta")
 
         ElseIf data.RowState = DataRowState.Modified Then
-            ' A modified row is checked only when Abierta has just turned True. One open record is
-            ' tolerated in the count, so the error needs at least two.
+            ' A modified row is checked only when Abierta has just turned True. Its stored copy is
+            ' still closed, so any other open record is an error.
             blnBuscarITsAbiertas = data("Abierta") AndAlso data("Abierta") <> Nz(data("Abierta", DataRowVersion.Original), Nothing)
-            nAbiertas = 1
+            nAbiertas = 0
         End If
         If blnBuscarITsAbiertas Then
             Dim dt As DataTable
