@@ -27,6 +27,7 @@ Public Class RHPlantillaCabecera
     Protected Overrides Sub RegisterValidateTasks(ByVal validateProcess As Process)
         MyBase.RegisterValidateTasks(validateProcess)
         validateProcess.AddTask(Of DataRow)(AddressOf ValidarDatosObligatorios)
+        validateProcess.AddTask(Of DataRow)(AddressOf ValidarClavePrimaria)
     End Sub
 
     ''' <summary>
