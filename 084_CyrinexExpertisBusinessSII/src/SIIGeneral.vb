@@ -230,6 +230,7 @@ Public Class SIIGeneral
                     Else
                         Documento = UCase(Documento)
                     End If
+                    Return Documento
                 End If
             End If
         End If
