@@ -295,6 +295,7 @@ Public Class SII_BajaCobrosMetalico
             BusinessHelper.UpdateTable(dtControlEnvio)
             BusinessHelper.UpdateTable(dtLineaEnvio)
             AdminData.CommitTx(True)
+            Return LogProceso
         End If
 
     End Function
