@@ -261,6 +261,7 @@ Public Class SII_BajaFacturasRecibidas
             BusinessHelper.UpdateTable(controlEnvio)
             BusinessHelper.UpdateTable(controlEnvioLinea)
             AdminData.CommitTx(True)
+            Return log
         End If
     End Function
 
