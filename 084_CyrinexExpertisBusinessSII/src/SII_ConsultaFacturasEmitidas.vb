@@ -134,8 +134,9 @@ Public Class SII_ConsultaFacturasEmitidas
             indiceEstadoCuadre = Nz(ht(UCase(data.EstadoCuadre)), -1)
             If (indiceEstadoCuadre <> -1) Then
                 lrFiltroEmitidas.EstadoCuadre = indiceEstadoCuadre
+            Else
+                lrFiltroEmitidas.EstadoCuadre = data.EstadoCuadre
             End If
-            lrFiltroEmitidas.EstadoCuadre = data.EstadoCuadre
         End If
 
         ' The pagination key is copied only when present, so a first query carries no
@@ -330,8 +331,9 @@ Public Class SII_ConsultaFacturasEmitidas
             indiceEstadoCuadre = Nz(ht(UCase(data.EstadoCuadre)), -1)
             If (indiceEstadoCuadre <> -1) Then
                 lrFiltroInf.EstadoCuadre = indiceEstadoCuadre
+            Else
+                lrFiltroInf.EstadoCuadre = data.EstadoCuadre
             End If
-            lrFiltroInf.EstadoCuadre = data.EstadoCuadre
         End If
 
         Return lrFiltroInf
@@ -410,8 +412,9 @@ Public Class SII_ConsultaFacturasEmitidas
             indiceEstadoCuadre = Nz(ht(UCase(data.EstadoCuadre)), -1)
             If (indiceEstadoCuadre <> -1) Then
                 lrFiltroInfAgr.EstadoCuadre = indiceEstadoCuadre
+            Else
+                lrFiltroInfAgr.EstadoCuadre = data.EstadoCuadre
             End If
-            lrFiltroInfAgr.EstadoCuadre = data.EstadoCuadre
         End If
 
         Return lrFiltroInfAgr
