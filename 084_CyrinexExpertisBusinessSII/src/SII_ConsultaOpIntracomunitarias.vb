@@ -96,7 +96,7 @@ Public Class SII_ConsultaOpIntracomunitarias
       IDFactura.NumSerieFacturaEmisor = data.NumSerieFacturaEmisor
       ' Nothing when no counterpart field is given.
       IDFactura.IDEmisorFactura = ProcessServer.ExecuteTask(Of DataConsultaSII, IDFacturaConsulta1TypeIDEmisorFactura)(AddressOf GetContraparte, data, services)
-      IDFactura.FechaExpedicionFacturaEmisor = Format(data.FechaExpedicionFacturaEmisor, SII_ETIQ_General.FORMATO_FECHAS)
+      If Nz(data.FechaExpedicionFacturaEmisor, Date.MinValue) <> Date.MinValue Then IDFactura.FechaExpedicionFacturaEmisor = Format(data.FechaExpedicionFacturaEmisor, SII_ETIQ_General.FORMATO_FECHAS)
       Return IDFactura
     End If
     Return Nothing
