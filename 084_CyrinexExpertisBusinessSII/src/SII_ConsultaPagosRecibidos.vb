@@ -80,7 +80,7 @@ Public Class SII_ConsultaPagosRecibidos
         ID.NombreRazon = data.ContraparteNombreRazon
 
         Dim IDEmisor As New PagosRecibidos.IDFacturaRecibidaNombreBCType
-        IDEmisor.IDEmisorFactura = ID
+        If Not ID.Item Is Nothing Then IDEmisor.IDEmisorFactura = ID
 
         'At2796
         If Length(data.NumSerieFacturaEmisor) > 0 Then IDEmisor.NumSerieFacturaEmisor = data.NumSerieFacturaEmisor
