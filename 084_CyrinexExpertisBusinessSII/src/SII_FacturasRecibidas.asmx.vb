@@ -108,8 +108,9 @@ Public Class SII_ConsultaFacturasRecibidas
             value = Nz(hs(UCase(data.EstadoCuadre)), -1)
             If value <> -1 Then
                 oFiltro.EstadoCuadre = CType(value, Business.SII.FacturasRecibidas.EstadoCuadreType)
+            Else
+                oFiltro.EstadoCuadre = CType(data.EstadoCuadre, Business.SII.FacturasRecibidas.EstadoCuadreType)
             End If
-            oFiltro.EstadoCuadre = CType(data.EstadoCuadre, Business.SII.FacturasRecibidas.EstadoCuadreType)
         End If
 
         ' The paging key is sent only when present and is cast to the received-invoice ID type.
@@ -223,8 +224,9 @@ Public Class SII_ConsultaFacturasRecibidas
             value = Nz(hs(UCase(data.EstadoCuadre)), -1)
             If value <> -1 Then
                 oFiltro.EstadoCuadre = CType(value, Business.SII.FacturasRecibidas.EstadoCuadreImputacionType)
+            Else
+                oFiltro.EstadoCuadre = CType(data.EstadoCuadre, Business.SII.FacturasRecibidas.EstadoCuadreImputacionType)
             End If
-            oFiltro.EstadoCuadre = CType(data.EstadoCuadre, Business.SII.FacturasRecibidas.EstadoCuadreImputacionType)
         End If
 
         Return oFiltro
@@ -260,8 +262,9 @@ Public Class SII_ConsultaFacturasRecibidas
             value = Nz(hs(UCase(data.EstadoCuadre)), -1)
             If value <> -1 Then
                 oFiltro.EstadoCuadre = CType(value, Business.SII.FacturasRecibidas.EstadoCuadreImputacionType)
+            Else
+                oFiltro.EstadoCuadre = CType(data.EstadoCuadre, Business.SII.FacturasRecibidas.EstadoCuadreImputacionType)
             End If
-            oFiltro.EstadoCuadre = CType(data.EstadoCuadre, Business.SII.FacturasRecibidas.EstadoCuadreImputacionType)
         End If
 
         Return oFiltro
