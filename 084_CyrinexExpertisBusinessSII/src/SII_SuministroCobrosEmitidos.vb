@@ -160,6 +160,8 @@ Public Class SII_SuministroCobrosEmitidos
                 MessagesLrCobros(MessagesLrCobros.Length - 1) = lr
 
             Catch ex As Exception
+                Dim listaError As ListaCobrosEnviados = services.GetService(Of ListaCobrosEnviados)()
+                ReDim Preserve listaError.CobrosFactura(-1)
                 Dim strIDFacturaError As String = String.Empty
                 If Not view Is Nothing AndAlso view.Rows.Count > 0 Then strIDFacturaError = view.Rows(0)("NFactura")
 
