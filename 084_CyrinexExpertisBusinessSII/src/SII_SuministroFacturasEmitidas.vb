@@ -122,12 +122,12 @@ Public Class SII_SuministroFacturasEmitidas
     End Function
 
     ''' <summary>
-    ''' The whole batch is classified from its first row. ValidarTipoComunicacion has already
+    ''' The whole batch is classified from its non-null flags. ValidarTipoComunicacion has already
     ''' required the non-null flags to agree.
     ''' </summary>
     <Task()> Public Shared Sub TratarTipoComunicacion(ByVal data As DataSuministroFacturas, ByVal services As ServiceProvider)
 
-        If CBool(data.dtFacturas.Rows(0)("DevolucionIvaViajeros")) Then
+        If (From c In data.dtFacturas Where Not c.IsNull("DevolucionIvaViajeros") AndAlso CBool(c("DevolucionIvaViajeros")) Select c).Any() Then
             ' Only Alta and Modificacion have a travellers' variant; other operation types stay as
             ' they are.
             If data.TipoOperacion = enumSIITipoOperacion.Alta Then
@@ -874,7 +874,8 @@ Public Class SII_SuministroFacturasEmitidas
         If (data.Factura.TipoFactura = ClaveTipoFacturaType.F2 OrElse _
             data.Factura.TipoFactura = ClaveTipoFacturaType.F4 OrElse _
             data.Factura.TipoFactura = ClaveTipoFacturaType.R5 OrElse _
-            Not (data.Factura.Contraparte.Item Is Nothing OrElse _
+            Not (data.Factura.Contraparte Is Nothing OrElse _
+                 data.Factura.Contraparte.Item Is Nothing OrElse _
                  data.Factura.ClaveRegimenEspecialOTrascendencia = IdOperacionesTrascendenciaTributariaType.Item02 OrElse _
                  TypeOf data.Factura.Contraparte.Item Is IDOtroType OrElse _
                  Left(data.Factura.Contraparte.Item, 1) = "N")) AndAlso _
@@ -1133,6 +1134,8 @@ Public Class SII_SuministroFacturasEmitidas
                         ' give "150", and a missing side counts as 0.
                         If Length(infoExenta("BaseImponibleSujetaExenta")) > 0 OrElse Length(infoExenta("ServiciosBISujetaExenta")) > 0 Then
                             BaseImponibleSujetaExenta = CStr(Nz(infoExenta("BaseImponibleSujetaExenta"), 0) + Nz(infoExenta("ServiciosBISujetaExenta"), 0))
+                        Else
+                            BaseImponibleSujetaExenta = Nothing
                         End If
                     Else
                         CausasExencion = CStr(infoExenta("CausaExencion") & String.Empty)
@@ -1650,9 +1653,11 @@ Public Class SII_SuministroFacturasEmitidas
 
                     If Length(rowFac("IDClaveRegimenEspecial")) = 0 AndAlso Length(resultClaveRegimen.ClaveRegimenEspecialOTrascendencia) > 0 Then
                         rowFac("IDClaveRegimenEspecial") = resultClaveRegimen.ClaveRegimenEspecialOTrascendencia
-                    ElseIf Length(resultClaveRegimen.ClaveRegimenEspecialOTrascendenciaAdicional1) > 0 Then
+                    End If
+                    If Length(resultClaveRegimen.ClaveRegimenEspecialOTrascendenciaAdicional1) > 0 Then
                         rowFac("IDClaveRegimenEspecial1") = resultClaveRegimen.ClaveRegimenEspecialOTrascendenciaAdicional1
-                    ElseIf Length(resultClaveRegimen.ClaveRegimenEspecialOTrascendenciaAdicional2) > 0 Then
+                    End If
+                    If Length(resultClaveRegimen.ClaveRegimenEspecialOTrascendenciaAdicional2) > 0 Then
                         rowFac("IDClaveRegimenEspecial2") = resultClaveRegimen.ClaveRegimenEspecialOTrascendenciaAdicional2
                     End If
                 End If
