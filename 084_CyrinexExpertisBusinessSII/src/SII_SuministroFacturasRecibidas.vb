@@ -204,7 +204,7 @@ Public Class SII_SuministroFacturasRecibidas
                 Dim IDFactura As IDFacturaRecibidaType = ProcessServer.ExecuteTask(Of DataRow, IDFacturaRecibidaType)(AddressOf GetIDFactura, facturaRecibo, services)
                 Dim FacturaRectFENS As Boolean = False
                 ' Option Compare Text makes this type comparison ignore case, so "f6" matches too.
-                If facturaRecibo("TipoFactura") = "F6" And facturaRecibo("ClaveREot") = 13 Then FacturaRectFENS = True
+                If facturaRecibo("TipoFactura") = "F6" AndAlso Nz(facturaRecibo("ClaveREot"), 0) = 13 Then FacturaRectFENS = True
 
                 ' A record is built unless the row is an F6 with key 13, or it has a zero base A
                 ' with a reference number and a type other than F5 or LC. For example, base 0 with
