@@ -148,6 +148,8 @@ Public Class SII_SuministroPagosRecibidos
                 ReDim Preserve vencimientosSII(vencimientosSII.Length)
                 vencimientosSII(vencimientosSII.Length - 1) = LRPagosEmitidas
             Catch ex As Exception
+                Dim vtoPagosFallidos As ListaPagosRecibidos = services.GetService(Of ListaPagosRecibidos)()
+                ReDim Preserve vtoPagosFallidos.PagosFactura(-1)
                 Dim errorControl As New ClassErrors
 
                 Dim idFactura As String = String.Empty
