@@ -36,7 +36,7 @@ Public Class DataArticuloIntro
         Me.CodArticulo = CodArticulo
         Me.Cantidad = Cantidad
         Me.Entidad = Entidad
-        If Me.Entidad < 0 Then Entidad = EnumEntidadArticulo.AlbaranVenta
+        If Me.Entidad < 0 Then Me.Entidad = EnumEntidadArticulo.AlbaranVenta
     End Sub
 
     ''' <summary>
@@ -47,6 +47,6 @@ Public Class DataArticuloIntro
         Me.Cantidad = Cantidad
         Me.Entidad = Entidad
         Me.Lote = lote
-        If Me.Entidad < 0 Then Entidad = EnumEntidadArticulo.AlbaranVenta
+        If Me.Entidad < 0 Then Me.Entidad = EnumEntidadArticulo.AlbaranVenta
     End Sub
 End Class
