@@ -381,8 +381,9 @@ Public Class RecepcionTransferenciaCabecera
                 knFinal.StockUpdateData = ProcessServer.ExecuteTask(Of DataTable, StockUpdateData())(AddressOf ActualizarStockDatatable, dtCabeceras, services)
             End If
 
-            Return knFinal
         End If
+
+        Return knFinal
     End Function
 
     Public Class DataNuevaCabTrans
@@ -433,9 +434,10 @@ Public Class RecepcionTransferenciaCabecera
                 oDatos.TargetClass = New RecepcionTransferenciaCabecera
                 oDatos.TargetField = "NAlbaranTransferencia"
                 oDatos.DateField = "FechaAlbaran"
+                If data.FechaAlbaran = Date.MinValue Then data.FechaAlbaran = Date.Today
                 oDatos.DateValue = data.FechaAlbaran
                 ' The receipt number comes from the chosen counter and is dated with FechaAlbaran.
-                ' FechaAlbaran keeps its default Date value when none was given to
+                ' FechaAlbaran is today's date when none was given to
                 ' DataCrearAlbTrans.
                 drNewCab("NAlbaranTransferencia") = ProcessServer.ExecuteTask(Of DatosCounterValue, String)(AddressOf Contador.CounterValue, oDatos, services)
                 drNewCab("IDCentroGestionSolicitante") = data.Cabecera("IDCentroGestionSolicitante")
@@ -531,6 +533,7 @@ Public Class RecepcionTransferenciaCabecera
                             oData.CabeceraAlbaran = dtCab.Rows(0)
                             oData.LineaAlbaran = drLinea
                             Dim stStock() As StockUpdateData = ProcessServer.ExecuteTask(Of RecepcionTransferenciaLinea.DataActuaStock, StockUpdateData())(AddressOf RecepcionTransferenciaLinea.ActualizarStock, oData, services)
+                            ArrayManager.Copy(stStock, stROstockActualizar)
                         End If
                     Next
 
