@@ -652,6 +652,7 @@ Public Class SincronizacionTPV
             End If
         Catch ex As Exception
             ' No existe tabla o no se puede conectar a la bbdd y se devuelve false.
+            cnxLocal.Close()
             Return False
         End Try
     End Function
