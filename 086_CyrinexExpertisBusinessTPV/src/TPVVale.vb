@@ -109,8 +109,7 @@ Public Class TPVVale
             ' table would fail here.
             Dim dtCentroGest As DataTable = objCentroGest.SelOnPrimaryKey(dtAlbVenta.Rows(0)("IDCentroGestion"))
 
-            ' When the centre has no counter of its own, an empty code is passed on, so
-            ' ObtenerContadorTPVVale falls back to the entity's default counter.
+            ' When the centre has no counter of its own, the entity's default counter is used.
             If Length(dtCentroGest.Rows(0)("IDContadorVale")) > 0 Then
                 data("IDVale") = ProcessServer.ExecuteTask(Of String, String) _
                             (AddressOf Contador.CounterValueID, _
@@ -118,7 +117,7 @@ Public Class TPVVale
             Else
                 'El centro de gestión no indica un contador concreto para la serie a obtener
                 Dim strContador As String = _
-                            ProcessServer.ExecuteTask(Of String, String)(AddressOf ObtenerContadorTPVVale, String.Empty, services)
+                            ProcessServer.ExecuteTask(Of Object, String)(AddressOf GetContadorTPVValeDefault, Nothing, services)
                 data("IDVale") = ProcessServer.ExecuteTask(Of String, String) _
                             (AddressOf Contador.CounterValueID, strContador, services)
             End If
