@@ -43,7 +43,7 @@ Friend Class AlertViewer
         Me.lblCreationDate.Text = ExpertisApp.Traslate("Fecha") + ": " + Format(Me.m_Alert.CreationDate, "dddd dd/MM/yyyy HH:mm")
         ' Encode before replacing newlines, or the inserted paragraph tags would be escaped
         ' too.
-        Dim sText = System.Net.WebUtility.HtmlEncode(Me.m_Alert.Text).Replace(System.Environment.NewLine, "</p><p>")
+        Dim sText = System.Net.WebUtility.HtmlEncode(If(Me.m_Alert.Text, String.Empty)).Replace(System.Environment.NewLine, "</p><p>")
         ' String.Format template: any literal brace added here must be doubled.
         Dim sHtml As String = "<body style=""font-family:'Microsoft Sans Serif'; font-size:8.25pt"">" + System.Environment.NewLine + _
             "<p>{0}</p>" + System.Environment.NewLine + _
