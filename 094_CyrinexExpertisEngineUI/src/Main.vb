@@ -270,13 +270,16 @@ Imports System.Windows.Forms
         If mShell.MdiChildren.Length > 0 Then
             ExpertisApp.GenerateMessage("Cierre todas las pantallas para poder realizar el cambio de empresa correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            ' Menus and areas are rebuilt only when the switch succeeds. ResetAreas first removes
-            ' the panels of the previous company.
+            ' Menus and areas are rebuilt only when the group or menu changes with the company.
+            ' ResetAreas first removes the panels of the previous company.
             If ExpertisApp.SetDataBase(databaseID) = True Then
                 ExpertisApp.GetSessionDescriptor(SessionInfo.User)
                 ResetAreas()
                 LoadAreas()
             End If
+            ' The company the session is on: the chosen one, or the old one when the
+            ' switch did not take place (a company that is not the user's).
+            databaseID = ExpertisApp.Token.DataBase.DataBaseID
 
             LoadBackgroundImage()
 
@@ -297,6 +300,7 @@ Imports System.Windows.Forms
     Public Shared Sub LoadBackgroundImage()
 
         If Not mShell.MDIControl Is Nothing Then
+            Dim oldImage As Image = mShell.MDIControl.BackgroundImage
 
             If Len(ExpertisApp.UserBackgroundImage) > 0 Then
                 Dim pic As Image = ExpertisApp.GetPicture(ExpertisApp.UserBackgroundImage, ExpertisApp.DefaultImagePath)
@@ -315,6 +319,7 @@ Imports System.Windows.Forms
             Else
                 mShell.MDIControl.BackgroundImage = Nothing
             End If
+            If Not oldImage Is Nothing Then oldImage.Dispose()
 
         End If
 
@@ -486,7 +491,9 @@ Imports System.Windows.Forms
         ' of 15 gives 15 * 60 * 1000 = 900000. While ChangeUser cannot close the open windows, the
         ' timer stays and this check repeats every second.
         If ActivityTimeOut.GetIdleTime >= ExpertisApp.SessionDescriptor.SessionIdleTimeout * 60 * 1000 Then
+            If Not mTmr Is Nothing Then mTmr.Enabled = False
             ChangeUser()
+            If Not mTmr Is Nothing Then mTmr.Enabled = True
         End If
     End Sub
 
