@@ -110,6 +110,7 @@ Friend Class OpenFormsPanel
                RemoveHandler child.Click, AddressOf OnFormButtonClick
                child.Tag = Nothing
                Me.Controls.Remove(child)
+               child.Dispose()
            Next
        End Sub
 	
@@ -146,9 +147,11 @@ Friend Class OpenFormsPanel
        End Property
 
        Private Sub Clear()
-           For Each childButton As Form In _owner.MdiChildren
-               RemoveFromFormButtonsBar(childButton)
-           Next
+           If _owner IsNot Nothing Then
+               For Each childButton As Form In _owner.MdiChildren
+                   RemoveFromFormButtonsBar(childButton)
+               Next
+           End If
            ' ToArray is needed because RemoveFromFormsList changes _listOfForms during the loop.
            For Each childForm As Form In _listOfForms.ToArray()
                RemoveFromFormsList(childForm)
@@ -161,6 +164,7 @@ Friend Class OpenFormsPanel
            ' Binding must come first because FillListOfForms reads _owner.MdiChildren. The parent
            ' must already be a Form, or _owner is Nothing here.
            BindToParent()
+           If _owner Is Nothing Then Return
 
            FillListOfForms()
            AddAllOpenedForms()
