@@ -175,11 +175,10 @@ Public Class Shell
 
             strWithDetails = System.Configuration.ConfigurationManager.AppSettings.Get("ExceptionDetails")
             ' blnWithDetails stays False when the ExceptionDetails setting is missing or
-            ' empty. Any text other than True or False makes Convert.ToBoolean throw, and the
-            ' outer Catch then swallows it, so no message is shown at all.
+            ' empty. Any text other than True or False also leaves it False.
             blnWithDetails = False
             If Not String.IsNullOrEmpty(strWithDetails) Then
-                blnWithDetails = Convert.ToBoolean(strWithDetails)
+                Boolean.TryParse(strWithDetails, blnWithDetails)
             End If
 
             ' Only one level of InnerException is added, and only when details are on.
