@@ -848,7 +848,9 @@ Public Class AdvSearch
             ' When the control is disabled, a one-pixel outline in FlatBorderColor is drawn
             ' over the base painting. Width - 1 and Height - 1 keep the right and bottom edges
             ' inside the control.
-            e.Graphics.DrawRectangle(New Pen(FlatBorderColor), New Rectangle(0, 0, Width - 1, Height - 1))
+            Using objPen As New Pen(FlatBorderColor)
+                e.Graphics.DrawRectangle(objPen, New Rectangle(0, 0, Width - 1, Height - 1))
+            End Using
         End If
     End Sub
 
