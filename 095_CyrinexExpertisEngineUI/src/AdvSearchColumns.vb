@@ -190,6 +190,7 @@ Public Class AdvSearchColumns
             For Each column In Me.List
                 If column.Key = key Then
                     Me.List(index) = Value
+                    Exit For
                 End If
                 index = index + 1
             Next
