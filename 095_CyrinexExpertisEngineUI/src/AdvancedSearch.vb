@@ -181,6 +181,7 @@ Public Class AdvancedSearch
         mAdvPosition.FormSize = Me.Size
 
         AdvancedSearchUtility1.AdvancedSearchCtr2.SaveAdvSearchPosition(mAdvPosition)
+        MyBase.OnClosed(e)
     End Sub
 
     Private Sub FixWindowLocation()
