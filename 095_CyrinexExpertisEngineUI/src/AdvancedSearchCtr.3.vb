@@ -665,7 +665,7 @@ Partial Public Class AdvancedSearchCtr
         ' Reassigning the current value reruns the AutoHideFilter layout.
         Me.AutoHideFilter = mblnAutoHideFilter
         ' Si no hay criterios y hay autorefresco se oculta el panel de filtrado
-        If Me.AdvSearchInfo.AdvSearchAutoRefresh AndAlso Me.mCurrentDynamicFilter.DynamicFilterItems.Count = 0 _
+        If Me.AdvSearchInfo IsNot Nothing AndAlso Me.AdvSearchInfo.AdvSearchAutoRefresh AndAlso Me.mCurrentDynamicFilter.DynamicFilterItems.Count = 0 _
             AndAlso Me.mCurrentDynamicFilter.DynamicResultItems.Count > 0 Then
             ' With auto-refresh on, no criteria and at least one result column, the panel is
             ' hidden and the query runs at once; mblnShowFilter keeps its value.
@@ -829,8 +829,11 @@ Partial Public Class AdvancedSearchCtr
             End If
             Return final_filter
         Catch ex As Exception
-            ' On error the message is shown and Nothing is returned.
+            ' On error the message is shown and a filter that returns no rows is returned.
             MessageBox.Show(ex.Message)
+            Dim ltNoRowsFilter As New Filter
+            ltNoRowsFilter.Add(New NoRowsFilterItem())
+            Return ltNoRowsFilter
         End Try
 
     End Function
