@@ -31,6 +31,9 @@ Partial Public Class AdvancedSearchCtr
         If Not textExpr Is Nothing Then
             textExpr = textExpr.Trim()
         End If
+        If Not textExpr2 Is Nothing Then
+            textExpr2 = textExpr2.Trim()
+        End If
 
         ' Every text-pattern case and the Range case fall through and return Nothing when
         ' their value is empty, so callers must treat Nothing as "no criterion for this
@@ -396,6 +399,7 @@ Partial Public Class AdvancedSearchCtr
             dlg.Text = Me.Text
 
             dlg.ShowDialog()
+            dlg.Dispose()
         End If
     End Sub
 
