@@ -20,11 +20,12 @@ Partial Public Class AdvancedSearchCtr
         If TypeOf sender Is Label Then
             Dim lblData As Label = CType(sender, Label)
             e.Effect = DragDropEffects.Move
-            Dim miPen As New Pen(Color.Red, 4)
-            miPen.EndCap = Drawing2D.LineCap.ArrowAnchor
-            ' Two arrows point in at the target label's row from x 0 and x 118.
-            pnlFilter.CreateGraphics.DrawLine(miPen, 0, lblData.Location.Y + 2, 9, lblData.Location.Y + 2)
-            pnlFilter.CreateGraphics.DrawLine(miPen, 118, lblData.Location.Y + 2, 107, lblData.Location.Y + 2)
+            Using miPen As New Pen(Color.Red, 4), g As Graphics = pnlFilter.CreateGraphics
+                miPen.EndCap = Drawing2D.LineCap.ArrowAnchor
+                ' Two arrows point in at the target label's row from x 0 and x 118.
+                g.DrawLine(miPen, 0, lblData.Location.Y + 2, 9, lblData.Location.Y + 2)
+                g.DrawLine(miPen, 118, lblData.Location.Y + 2, 107, lblData.Location.Y + 2)
+            End Using
         End If
     End Sub
     Private Sub LabelDragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
@@ -54,6 +55,9 @@ Partial Public Class AdvancedSearchCtr
                     oDraggedFilterItem.Order = oTargetFilterItem.Order
                     oTargetFilterItem.Order += 1
                 ElseIf oTargetFilterItem.Order > oDraggedFilterItem.Order + 1 Then
+                    For Each oFilterItem As DynamicFilterItem In mCurrentDynamicFilter.DynamicFilterItems
+                        If oFilterItem.Order > oDraggedFilterItem.Order AndAlso oFilterItem.Order < oTargetFilterItem.Order Then oFilterItem.Order -= 1
+                    Next
                     oDraggedFilterItem.Order = oTargetFilterItem.Order - 1
                 End If
 
@@ -79,6 +83,7 @@ Partial Public Class AdvancedSearchCtr
             ' Blocks until the drop or cancel. The label itself is the drag data read back with
             ' GetData(GetType(Label)).
             ctr.DoDragDrop(sender, DragDropEffects.Move)
+            If btnDragDrop IsNot Nothing Then RemoveDragDrop()
         End If
     End Sub
     Private Sub MoveDragDrop(ByVal point As System.Drawing.Point, ByVal lbl As Control)
@@ -275,6 +280,10 @@ Partial Public Class AdvancedSearchCtr
             If Not oDfoi.SecondControl Is Nothing Then
                 pnlFilter.Controls.Remove(oDfoi.SecondControl)
                 oDfoi.SecondControl.Dispose()
+            End If
+            If Not oDfoi.DescControl Is Nothing Then
+                pnlFilter.Controls.Remove(oDfoi.DescControl)
+                oDfoi.DescControl.Dispose()
             End If
             pnlFilter.Controls.Remove(oDfoi.CtrOperator)
             oDfoi.CtrOperator.Dispose()
