@@ -86,7 +86,7 @@ Partial Public Class AdvancedSearchUtility
             e.CreatedDynamicSearch.SourceObject.text = e.CreatedDynamicSearch.SelectedRow.Rows(0).Item(e.CreatedDynamicSearch.RecursiveSearchField)
             If (e.DescriptionField IsNot Nothing) Then
                 ' The source control's Tag holds the control that shows the description.
-                CType(e.CreatedDynamicSearch.SourceObject.tag, Control).Text = CType(e.CreatedDynamicSearch.SelectedRow.Rows(0).Item(e.DescriptionField), String)
+                CType(e.CreatedDynamicSearch.SourceObject.tag, Control).Text = Convert.ToString(e.CreatedDynamicSearch.SelectedRow.Rows(0).Item(e.DescriptionField))
             End If
         End If
         ' The active search returns to the parent whether or not a value was chosen.
