@@ -170,7 +170,7 @@ Public Class CalendarBox : Inherits Janus.Windows.CalendarCombo.CalendarCombo : 
         End Get
     End Property
 
-    <DefaultValue(GetType(Janus.Windows.CalendarCombo.EditStyle), "Free")> _
+    <DefaultValue(GetType(Janus.Windows.CalendarCombo.EditStyle), "Manual")> _
     Public Overloads Property EditStyle() As Janus.Windows.CalendarCombo.EditStyle
         Get
             Return MyBase.EditStyle
