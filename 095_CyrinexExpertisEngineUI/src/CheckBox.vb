@@ -63,7 +63,7 @@ Partial Public Class CheckBox
         End Set
     End Property
 
-    <DefaultValue(GetType(Janus.Windows.UI.VisualStyle), "Office2003")> Public Overloads Property VisualStyle() As Janus.Windows.UI.VisualStyle
+    <DefaultValue(GetType(Janus.Windows.UI.VisualStyle), "OfficeXP")> Public Overloads Property VisualStyle() As Janus.Windows.UI.VisualStyle
         Get
             Return MyBase.VisualStyle
         End Get
