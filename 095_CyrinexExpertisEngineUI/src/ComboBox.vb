@@ -212,9 +212,8 @@ Public Class ComboBox
         If Not mdvwDataView Is Nothing Then
             Return mdvwDataView.GetEnumerator
         Else
-            ' With no data loaded there is no enumerator, so callers must check for Nothing before
-            ' iterating.
-            Return Nothing
+            ' With no data loaded an empty enumerator is returned, so iterating yields nothing.
+            Return (New Object() {}).GetEnumerator()
         End If
     End Function
 
@@ -427,7 +426,7 @@ Public Class ComboBox
             mstrPrimaryDataFields = Value
             ' A semicolon-separated list is split into field names, for example "A;B" becomes the
             ' two fields A and B.
-            If Not mstrPrimaryDataFields Is Nothing Then mNeededData.PrimaryDataFields = mstrPrimaryDataFields.Split(";"c)
+            If Not mstrPrimaryDataFields Is Nothing Then mNeededData.PrimaryDataFields = mstrPrimaryDataFields.Split(";"c) Else mNeededData.PrimaryDataFields = Nothing
         End Set
     End Property
 
@@ -436,7 +435,7 @@ Public Class ComboBox
     End Function
 
     Private Sub ResetPrimaryDataFields()
-        mstrPrimaryDataFields = Nothing
+        PrimaryDataFields = Nothing
     End Sub
 
     ''' <summary>
@@ -449,7 +448,7 @@ Public Class ComboBox
         End Get
         Set(ByVal Value As String)
             mstrSecondaryDataFields = Value
-            If Not mstrSecondaryDataFields Is Nothing Then mNeededData.SecondaryDataFields = mstrSecondaryDataFields.Split(";"c)
+            If Not mstrSecondaryDataFields Is Nothing Then mNeededData.SecondaryDataFields = mstrSecondaryDataFields.Split(";"c) Else mNeededData.SecondaryDataFields = Nothing
         End Set
     End Property
 
@@ -458,7 +457,7 @@ Public Class ComboBox
     End Function
 
     Private Sub ResetSecondaryDataFields()
-        mstrSecondaryDataFields = Nothing
+        SecondaryDataFields = Nothing
     End Sub
 
 #End Region
@@ -777,7 +776,7 @@ Public Class ComboBox
         End Set
     End Property
 
-    <DefaultValue(GetType(Janus.Windows.GridEX.VisualStyle), "Standard")> _
+    <DefaultValue(GetType(Janus.Windows.GridEX.VisualStyle), "Office2003")> _
     Public Overloads Property VisualStyle() As Janus.Windows.GridEX.VisualStyle
         Get
             Return MyBase.VisualStyle
@@ -915,11 +914,12 @@ Public Class ComboBox
         ' A disabled control gets a border in the flat border colour over the base painting.
         If Enabled = False Then
             With e.Graphics
-                Dim pen As New Pen(Me.FlatBorderColor)
+                Using pen As New Pen(Me.FlatBorderColor)
                 ' Width - 1 and Height - 1 keep the border inside the control. For 100 by 21
                 ' pixels it spans x 0 to 99 and y 0 to 20.
                 Dim rect As New Rectangle(0, 0, Width - 1, Height - 1)
                 .DrawRectangle(pen, rect)
+                End Using
             End With
         End If
     End Sub
