@@ -427,7 +427,9 @@ Public Class CounterTextBox
         If Not Me.Enabled Then
             ' Draws a one-pixel frame while disabled. Width-1 and Height-1 keep it inside the
             ' control, because DrawRectangle covers one pixel beyond the given size.
-            e.Graphics.DrawRectangle(New Pen(Me.FlatBorderColor), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Me.FlatBorderColor)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
     End Sub
 
