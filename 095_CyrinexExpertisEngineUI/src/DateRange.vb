@@ -57,7 +57,9 @@ Public Class DateRange
       If Not Enabled Then
          ' Drawn after the base paint so the flat border still shows when disabled. The minus
          ' one keeps the right and bottom edges inside the control.
-         e.Graphics.DrawRectangle(New Pen(Me.FlatBorderColor), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+         Using borderPen As New Pen(Me.FlatBorderColor)
+            e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+         End Using
       End If
    End Sub
    Private Sub OpenConfigureWindow()
@@ -138,7 +140,7 @@ Public Class DateRange
       Sub New(ByVal Year As DDRYear)
          Me.New()
          _Year = Year
-         _Month = New DDRMonth
+         _Month = Nothing
       End Sub
       Sub New(ByVal Month As DDRMonth)
          Me.New()
@@ -302,9 +304,9 @@ Public Class DateRange
                      relMonth = relMonth - 12
                      ' The end day is looked up for that month and year, so month lengths and
                      ' leap years are followed.
-                     ToDateF = New Date(baseYear + i, relMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i, relMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i, relMonth, Date.DaysInMonth(baseYear + i, relMonth), 23, 59, 59)
                   Else
-                     ToDateF = New Date(baseYear + i - 1, relMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i - 1, relMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i - 1, relMonth, Date.DaysInMonth(baseYear + i - 1, relMonth), 23, 59, 59)
                   End If
                Else
                   ' Month 0 arrives here as 13, which New Date rejects, so Mode 0 needs a
@@ -315,11 +317,11 @@ Public Class DateRange
                      ' Negative fixed months start in the year before rangeYear, as in GetText.
                      NewDateF = New Date(baseYear + i - 2, relMonth, 1)
                      relNumMonth = relNumMonth - 12
-                     ToDateF = New Date(baseYear + i - 1, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i - 1, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i - 1, relNumMonth, Date.DaysInMonth(baseYear + i - 1, relNumMonth), 23, 59, 59)
                   Else
                      NewDateF = New Date(baseYear + i - 2, relMonth, 1)
                      relNumMonth = relNumMonth
-                     ToDateF = New Date(baseYear + i - 2, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i - 2, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i - 2, relNumMonth, Date.DaysInMonth(baseYear + i - 2, relNumMonth), 23, 59, 59)
                   End If
                End If
             Else
@@ -330,9 +332,9 @@ Public Class DateRange
                   relNumMonth = relMonth + Month.NumberOfMonths - 1
                   If relNumMonth > 12 Then
                      relNumMonth = relNumMonth - 12
-                     ToDateF = New Date(baseYear + i - 1, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i - 1, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i - 1, relNumMonth, Date.DaysInMonth(baseYear + i - 1, relNumMonth), 23, 59, 59)
                   Else
-                     ToDateF = New Date(baseYear + i - 2, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i - 2, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i - 2, relNumMonth, Date.DaysInMonth(baseYear + i - 2, relNumMonth), 23, 59, 59)
                   End If
                ElseIf relMonth > 12 Then
                   relMonth = relMonth - 12
@@ -341,18 +343,18 @@ Public Class DateRange
                   relNumMonth = relMonth + Month.NumberOfMonths - 1
                   If relNumMonth > 12 Then
                      relNumMonth = relNumMonth - 12
-                     ToDateF = New Date(baseYear + i + 1, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i + 1, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i + 1, relNumMonth, Date.DaysInMonth(baseYear + i + 1, relNumMonth), 23, 59, 59)
                   Else
-                     ToDateF = New Date(baseYear + i, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i, relNumMonth, Date.DaysInMonth(baseYear + i, relNumMonth), 23, 59, 59)
                   End If
                Else
                   NewDateF = New Date(baseYear + i - 1, relMonth, 1)
                   relNumMonth = relMonth + Month.NumberOfMonths - 1
                   If relNumMonth > 12 Then
                      relNumMonth = relNumMonth - 12
-                     ToDateF = New Date(baseYear + i, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i, relNumMonth, Date.DaysInMonth(baseYear + i, relNumMonth), 23, 59, 59)
                   Else
-                     ToDateF = New Date(baseYear + i - 1, relNumMonth, System.Globalization.CultureInfo.CurrentCulture.Calendar.GetDaysInMonth(baseYear + i - 1, relNumMonth), 23, 59, 59)
+                     ToDateF = New Date(baseYear + i - 1, relNumMonth, Date.DaysInMonth(baseYear + i - 1, relNumMonth), 23, 59, 59)
                   End If
                End If
             End If
