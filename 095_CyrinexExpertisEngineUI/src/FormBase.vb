@@ -19,6 +19,9 @@ Public Class FormBase
     ''' <summary>Variable que almacena el estado de los registros</summary>
     Private mlngRecordsState As RecordsState
 
+    ''' <summary>The last UpdateChanges saved nothing: validation failed or RecordUpdating was cancelled</summary>
+    Private mblnUpdateCancelled As Boolean
+
     ''' <summary>Tiene la vista de datos</summary>
     Private mstrViewName As String
 
@@ -164,7 +167,7 @@ Public Class FormBase
 
         If Not mtblTable Is Nothing Then
             mtblTable.Rows.Add(New Object() {value})
-            Return mtblTable.Rows.Count
+            Return mtblTable.Rows.Count - 1
         Else
             Return 0
         End If
@@ -915,6 +918,8 @@ Public Class FormBase
 
         If table Is Nothing Then Exit Sub
 
+        RemoveHandler table.ColumnChanged, New DataColumnChangeEventHandler(AddressOf ColumnChanged)
+        RemoveHandler table.RowDeleted, New DataRowChangeEventHandler(AddressOf RowDeleted)
         AddHandler table.ColumnChanged, New DataColumnChangeEventHandler(AddressOf ColumnChanged)
         AddHandler table.RowDeleted, New DataRowChangeEventHandler(AddressOf RowDeleted)
 
@@ -1432,8 +1437,7 @@ Public Class FormBase
 
             ' Añadir al fomulario la detección de ediciones
             If Not IsNothing(mtblTable) Then
-                ' Each call adds handlers again. Only a table not seen before is wired exactly
-                ' once.
+                ' Each call wires the handlers again. A table is never wired more than once.
                 If enableEditEvents Then BindEditEvents(mtblTable)
                 If BusinessRulesByDataManager Then EnableBusinessCall(mtblTable)
             End If
@@ -1559,9 +1563,11 @@ Public Class FormBase
                         Exit Sub
 
                     Case DialogResult.Yes
-                        ' UpdateChanges never sets e.Cancel. The close or navigation goes
-                        ' ahead even when validation fails or RecordUpdating is cancelled.
+                        ' UpdateChanges never sets e.Cancel. When validation fails or
+                        ' RecordUpdating is cancelled nothing is saved, so the close or
+                        ' navigation is cancelled.
                         UpdateChanges()
+                        e.Cancel = mblnUpdateCancelled
 
                     Case Else
                 End Select
@@ -1578,9 +1584,11 @@ Public Class FormBase
     Protected Overridable Sub UpdateChanges()
         Dim args As New CancelEventArgs()
 
+        mblnUpdateCancelled = True
         If Me.Validate() Then
             OnRecordUpdating(args)
             If Not args.Cancel Then
+                mblnUpdateCancelled = False
                 UpdateData(True)
                 OnRecordUpdated(EventArgs.Empty)
                 ChangesUpdated()
@@ -1754,6 +1762,7 @@ Public Class FormBase
 
         If table Is Nothing Then Exit Sub
 
+        RemoveHandler table.ColumnChanging, New DataColumnChangeEventHandler(AddressOf BRColumnChanging)
         AddHandler table.ColumnChanging, New DataColumnChangeEventHandler(AddressOf BRColumnChanging)
 
     End Sub
@@ -1886,6 +1895,8 @@ Public Class FormBase
                         ' Replacement tables reach their data item as a Navigate load. Tables
                         ' with no matching data item are only stored in the DataSet.
                         dii.SetData(DataProviderActions.Navigate, dt)
+                        If Me.RecordsState <> RecordsState.Search Then BindEditEvents(dt)
+                        If dii.BusinessRulesByDataManager Then EnableBusinessCall(dt)
                     End If
                 Next
             End If
@@ -2042,8 +2053,8 @@ Public Class FormBase
         ' A separator divides existing actions from descriptor actions only when both are
         ' present. Another separator goes in wherever GroupIndex changes. For example, groups
         ' 1,1,2 after existing actions give: separator, action, action, separator, action.
-        If Descriptor.Actions.Length > 0 AndAlso FormActions.Count > 0 Then
-            AddSeparator()
+        If Descriptor.Actions.Length > 0 Then
+            If FormActions.Count > 0 Then AddSeparator()
             currentGroup = Descriptor.Actions(0).GroupIndex
         End If
 
