@@ -245,6 +245,7 @@ Class GZipClientChannelSink
                     count = responseStream.Read(buffer, 0, 4096)
                 End While
                 streamBackp.Position = 0
+                responseStream.Close()
                 responseStream = streamBackp
 
                 Dim sLine As String = [call].Uri + "." + [call].MethodName + " <- " + CStr(responseStream.Length)
