@@ -685,6 +685,11 @@ Partial Public Class Grid
                     c.Visible = False
 
                 End If
+
+                ' lo saco del Search por Columnas
+                If AdvSearchColumns(c.Key) IsNot Nothing Then
+                    AdvSearchColumns.Remove(AdvSearchColumns(c.Key))
+                End If
             ElseIf securityFieldRestriction = FieldRestriction.ReadOnly Then
                 If c.EditType <> EditType.NoEdit Then
                     c.EditType = EditType.NoEdit
