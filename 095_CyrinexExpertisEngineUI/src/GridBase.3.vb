@@ -587,9 +587,9 @@ Partial Public Class GridBase
         ' configured.
         Select Case FilterMode
             Case FilterMode.Advanced, FilterMode.None
-                Me.ShowFilterRow1.Text = ExpertisApp.Traslate(HIDE_FILTERROW)
-            Case FilterMode.Automatic
                 Me.ShowFilterRow1.Text = ExpertisApp.Traslate(SHOW_FILTERROW)
+            Case FilterMode.Automatic
+                Me.ShowFilterRow1.Text = ExpertisApp.Traslate(HIDE_FILTERROW)
         End Select
 
     End Sub
