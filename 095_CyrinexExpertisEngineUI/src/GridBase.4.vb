@@ -312,6 +312,10 @@ Partial Public Class GridBase
     Private Sub DeleteGlobalLayout()
         Dim appService As New ApplicationService
         appService.DeleteGlobalLayout(ProgramID, GLGridName)
+        Dim prog As ProgramDescriptor = ExpertisApp.ProgramDescriptor(ProgramID)
+        If Not prog Is Nothing AndAlso Not prog.GlobalLayouts Is Nothing Then
+            prog.GlobalLayouts.Add(New GlobalLayout(GLGridName, String.Empty))
+        End If
         RemoveLayoutGlobalMenu.Visible = Janus.Windows.UI.InheritableBoolean.False
 
         ExpertisApp.GenerateMessage("El Diseño Global se ha eliminado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -396,7 +400,7 @@ Partial Public Class GridBase
 
         Dim gl As GlobalLayout
         Dim NeedUpdate As Boolean
-        If Not prog Is Nothing Then
+        If Not prog Is Nothing AndAlso Not prog.GlobalLayouts Is Nothing Then
             gl = prog.GlobalLayouts(GLGridName)
             If Not gl Is Nothing Then
                 ' An empty global layout leaves mGlobalLayout unchanged.
@@ -662,9 +666,15 @@ Partial Public Class GridBase
     Private Sub DeleteManagerLayout(ByVal layoutID As Guid)
         Dim appSvr As New ApplicationService
         appSvr.DeleteManagerLayout(layoutID)
+        Dim gridName As String
+        If IsMdiForm Then
+            gridName = Me.Name
+        Else
+            gridName = GetFormFullname() & "." & Me.Name
+        End If
         If Not ExpertisApp.ProgramDescriptor(ProgramID) Is Nothing AndAlso _
-                ExpertisApp.ProgramDescriptor(ProgramID).ManagerLayouts.Contains(Me.Name) Then
-            Dim mgHashTable As Hashtable = CType(ExpertisApp.ProgramDescriptor(ProgramID).ManagerLayouts(Me.Name), Hashtable)
+                ExpertisApp.ProgramDescriptor(ProgramID).ManagerLayouts.Contains(gridName) Then
+            Dim mgHashTable As Hashtable = CType(ExpertisApp.ProgramDescriptor(ProgramID).ManagerLayouts(gridName), Hashtable)
             mgHashTable.Remove(layoutID)
             If mgHashTable.Count = 0 Then
                 ' When the last manager layout is gone, only the initial-layout entry (index
