@@ -352,7 +352,8 @@ Partial Public Class GridBase
                     Dim rowIndex As Integer
                     ' Select returns a fixed array, so setting CheckValue to False inside the
                     ' loop does not change which rows are visited.
-                    Dim rows() As DataRow = CType(Me.DataSource, DataTable).Select("Expertis.CheckValue = 1")
+                    Dim rows() As DataRow = CType(Me.DataSource, DataTable).Select("[Expertis.CheckValue] = True")
+                    Dim keptRows As New Generic.List(Of DataRow)
                     For rowIndex = 0 To rows.Length - 1
                         row2 = rows(rowIndex)
                         rg = Me.GetRow(row2)
@@ -377,15 +378,19 @@ Partial Public Class GridBase
 
                                 mCheckTable.LoadDataRow(row2.ItemArray, True)
                                 OnRecordChecked(New CheckedEventArgs(CheckStates.UnChecked, rg, row2))
+                            Else
+                                keptRows.Add(row2)
                             End If
                         End If
                     Next rowIndex
 
                     mCheckTable.EndLoadData()
-                    ' This empties the check table whatever the handlers decided, including
-                    ' rows whose uncheck was cancelled. The values loaded above do not survive
-                    ' it.
+                    ' This empties the check table, then reloads the rows whose uncheck was
+                    ' cancelled. The values loaded above do not survive it.
                     mCheckTable.Rows.Clear()
+                    For Each kept As DataRow In keptRows
+                        mCheckTable.LoadDataRow(kept.ItemArray, True)
+                    Next kept
                 Else
                     ' While checked items are shown, the DataSource is the check table itself,
                     ' so it is emptied directly with no per-row CheckingRecord or
