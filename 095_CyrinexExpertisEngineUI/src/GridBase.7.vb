@@ -259,6 +259,7 @@ Partial Public Class GridBase
             ' carries the new state.
             Dim rowCheck As DataRow = CheckTable.LoadDataRow(rowView.ItemArray, True)
 
+            If Not CheckFields Is Nothing Then
             For Each check As CheckField In CheckFields
                 If rowIsChecked Then
                     If check.LinkField <> String.Empty Then
@@ -276,6 +277,7 @@ Partial Public Class GridBase
                     End Select
                 End If
             Next
+            End If
             ' An unchecked row is still loaded into CheckTable first so its fields can be
             ' reset, and only then removed.
             If rowIsChecked = False Then
@@ -296,7 +298,7 @@ Partial Public Class GridBase
     Private Sub DisableColumns()
         If UseCheck And AllowEdit = InheritableBoolean.False Then
             For Each oCol As GridEXColumn In Columns
-                If Not CheckFields Is Nothing AndAlso Not CheckFields.Contains(oCol.Key) Then
+                If CheckFields Is Nothing OrElse Not CheckFields.Contains(oCol.Key) Then
                     oCol.EditType = EditType.NoEdit
                 End If
             Next
@@ -703,7 +705,7 @@ Partial Public Class GridBase
             OnCheckingRecord(oEvento)    ' PERMITE SELECCIONAR
 
             If oEvento.Cancel Then
-                GetRow.IsChecked = False
+                GetRow.IsChecked = Not GetRow.IsChecked
             Else
 
                 Dim grdRowChecked As GridEXRow = GetRow()
