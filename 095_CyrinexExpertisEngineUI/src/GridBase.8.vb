@@ -617,7 +617,7 @@ Partial Public Class GridBase
             Return List.IndexOf(value)
         End Function 'IndexOf
 
-        Public Sub Insert(ByVal index As Integer, ByVal value As GroupLayout)
+        Public Sub Insert(ByVal index As Integer, ByVal value As FormatCondition)
             List.Insert(index, value)
         End Sub 'Insert
 
