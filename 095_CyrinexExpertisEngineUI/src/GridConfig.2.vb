@@ -331,7 +331,7 @@ Partial Public Class GridConfig
         Next
 
         For Each drFila In dttHiddenCols.Rows
-            If (drFila.RowState = DataRowState.Added) Then
+            If (drFila.RowState = DataRowState.Added) AndAlso Not CBool(drFila.Item("NotInGrid")) Then
                 mGrid.Columns.Item(drFila.Item("Key")).Visible = False
             End If
         Next
