@@ -291,6 +291,7 @@ Public Class NeededData : Implements INeedData
         Set(ByVal Value As DataTable)
             ' The value must not be Nothing. CurrentRow is cleared because the old row belongs to
             ' the previous table.
+            If mData IsNot Nothing Then RemoveHandler mData.RowChanged, AddressOf RowChanged
             mData = Value
             Me.CurrentRow = Nothing
             AddHandler mData.RowChanged, AddressOf RowChanged
