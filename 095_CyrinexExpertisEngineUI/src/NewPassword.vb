@@ -41,12 +41,13 @@ Public Class NewPassword
 
 		Dim imagename As String = IO.Path.Combine(ExpertisApp.DefaultImagePath, "SplashImage.png")
         If File.Exists(imagename) Then
-            Dim img As Image = Image.FromFile(imagename)
+            Using img As Image = Image.FromFile(imagename)
             Me.BackgroundImage = New Bitmap(img)
             ' With no border, the form takes the image's exact pixel size, replacing the
             ' designer's 400x256.
             Me.Width = img.Width
             Me.Height = img.Height
+            End Using
         End If
 	End Sub
 
