@@ -195,7 +195,9 @@ Public Class NumericTextBox
         ' Drawn after the base paint so the border sits on top. Width - 1 and Height - 1 keep
         ' the right and bottom edges inside the control, because DrawRectangle covers one
         ' extra pixel.
-        e.Graphics.DrawRectangle(New Pen(Me.FlatBorderColor), 0, 0, Me.Width - 1, Me.Height - 1)
+        Using borderPen As New Pen(Me.FlatBorderColor)
+            e.Graphics.DrawRectangle(borderPen, 0, 0, Me.Width - 1, Me.Height - 1)
+        End Using
     End Sub
 
 #Region "Soporte de BindingSource"
