@@ -461,29 +461,40 @@ Partial Public Class ExpertisApp
     Public Shared Property ProgramDescriptor(ByVal programID As Guid) As ProgramDescriptor
         Get
             Dim value As ProgramDescriptor
-            If Not s_programDescriptors.TryGetValue(programID, value) Then
-                Dim aJob As AsyncJob = Nothing
-                If s_programDescriptorJobs.TryGetValue(programID, aJob) Then
-                    aJob.WaitForEnd()
-                    value = s_programDescriptors(programID)
-                End If
+            Dim found As Boolean
+            Dim aJob As AsyncJob = Nothing
+            SyncLock s_programDescriptorLock
+                found = s_programDescriptors.TryGetValue(programID, value)
+                If Not found Then s_programDescriptorJobs.TryGetValue(programID, aJob)
+            End SyncLock
+            If Not found AndAlso aJob IsNot Nothing Then
+                aJob.WaitForEnd()
+                SyncLock s_programDescriptorLock
+                    s_programDescriptors.TryGetValue(programID, value)
+                End SyncLock
             End If
             Return value
         End Get
         Set(ByVal Value As ProgramDescriptor)
-            s_programDescriptors(programID) = Value
+            SyncLock s_programDescriptorLock
+                s_programDescriptors(programID) = Value
+            End SyncLock
         End Set
     End Property
 
     Private Shared Sub ResetProgramsDescriptorCache()
-        s_programDescriptors = New Dictionary(Of Guid, ProgramDescriptor)
+        SyncLock s_programDescriptorLock
+            s_programDescriptors = New Dictionary(Of Guid, ProgramDescriptor)
+        End SyncLock
     End Sub
 
 	Private Shared Sub BeginGetProgramDescriptor(ByVal programInfo As ThreadProgramInfo)
 		If Not programInfo.ProgramID.Equals(Guid.Empty) AndAlso ProgramDescriptor(programInfo.ProgramID) Is Nothing Then
 			Dim aJob As New AsyncJob(AddressOf GetProgramDescriptor)
+			SyncLock s_programDescriptorLock
+				s_programDescriptorJobs.Add(programInfo.ProgramID, aJob)
+			End SyncLock
 			aJob.Start(programInfo)
-			s_programDescriptorJobs.Add(programInfo.ProgramID, aJob)
 		End If
 	End Sub	
 
@@ -492,10 +503,16 @@ Partial Public Class ExpertisApp
         properties.AsociateAction = programInfo.AsociateAction
 
         Dim client As New ApplicationService()
-        ProgramDescriptor(programInfo.ProgramID) = client.GetProgramDescriptor(programInfo.ProgramID, properties)
-        s_programDescriptorJobs.Remove(programInfo.ProgramID)
+        Try
+            ProgramDescriptor(programInfo.ProgramID) = client.GetProgramDescriptor(programInfo.ProgramID, properties)
+        Finally
+            SyncLock s_programDescriptorLock
+                s_programDescriptorJobs.Remove(programInfo.ProgramID)
+            End SyncLock
+        End Try
     End Sub
 
+    Private Shared ReadOnly s_programDescriptorLock As New Object()
     Private Shared s_programDescriptors As New Dictionary(Of Guid, ProgramDescriptor)
     Private Shared s_programDescriptorJobs As New Dictionary(Of Guid, AsyncJob)
 
@@ -599,6 +616,8 @@ Partial Public Class ExpertisApp
 			s_Dictionary = BuildDictionary(service.GetDictionary(Token.LanguageId))
 			If Not (s_Dictionary Is Nothing) Then
 				SaveDictionary()
+			Else
+				s_Dictionary = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 			End If
 		Else
 			ReadDictionary()
@@ -847,6 +866,7 @@ Partial Public Class ExpertisApp
 					End If
 				End If
 			Catch ex As Exception
+				MessageBox.Show(ex.Message, Resources.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 			End Try
 
 		ElseIf program.Type = ProgramType.Web Then
