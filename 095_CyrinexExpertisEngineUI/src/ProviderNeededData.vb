@@ -46,7 +46,7 @@ Public Class ProviderNeededData
     Private Function Add(ByVal value As Object) As Integer Implements System.Collections.IList.Add
         If Not mData Is Nothing Then
             mData.Rows.Add(New Object() {value})
-            Return mData.Rows.Count
+            Return mData.Rows.Count - 1
         End If
     End Function
     Public Sub Clear() Implements System.Collections.IList.Clear
@@ -162,7 +162,10 @@ Public Class ProviderNeededData
     End Property
 
     Public Function AddNew() As Object Implements System.ComponentModel.IBindingList.AddNew
-        mData.Rows.Add(mData.NewRow)
+        Dim newRow As DataRow = mData.NewRow
+        mData.Rows.Add(newRow)
+        Me.Row = newRow
+        Return New BindingRow(newRow)
     End Function
     Public ReadOnly Property AllowEdit() As Boolean Implements System.ComponentModel.IBindingList.AllowEdit
         Get
