@@ -147,7 +147,7 @@ Public Class RadioButton
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal key As System.Windows.Forms.Keys) As Boolean
         If key = Keys.Enter Then key = Keys.Tab
-        MyBase.ProcessDialogKey(key)
+        Return MyBase.ProcessDialogKey(key)
     End Function
     ''' <summary>
     ''' While the restriction is ReadOnly, requests to show the control are ignored, but it can
