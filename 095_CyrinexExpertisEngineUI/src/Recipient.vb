@@ -104,7 +104,7 @@ Public Class RecipientCollection
             ' at _handle + i*S.
             _handle = Marshal.AllocHGlobal(_count * itemSize)
 
-            Dim currentPtr As Integer = CInt(_handle)
+            Dim currentPtr As Long = _handle.ToInt64()
 
             For Each r As Recipient In outer
                 Dim native = r.GetInteropRepresentation
@@ -124,7 +124,7 @@ Public Class RecipientCollection
                 Dim t As Type = GetType(MapiMailMessage.MAPIHelperInterop.MapiRecipDesc)
 
                 Dim size As Integer = Marshal.SizeOf(t)
-                Dim current As Integer = CInt(_handle)
+                Dim current As Long = _handle.ToInt64()
 
                 ' Each entry is destroyed before the block is freed, so the memory the marshaler
                 ' allocated for its fields is released while the entry can still be read.
