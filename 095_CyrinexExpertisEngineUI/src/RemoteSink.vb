@@ -130,7 +130,7 @@ Public Class CliSink : Implements IClientChannelSink
 
         Dim origStream As System.IO.Stream = responseStream
         ' The whole response is copied into memory so its length can be logged and the
-        ' formatter can still read it; the transport stream is left at its end.
+        ' formatter can still read it; the transport stream is then closed.
         Dim ms As New System.IO.MemoryStream
         Dim bytes(1023) As Byte
         Dim b As Int32
@@ -140,6 +140,7 @@ Public Class CliSink : Implements IClientChannelSink
             b = origStream.Read(bytes, 0, 1024)
             ms.Write(bytes, 0, b)
         Loop While b > 0
+        origStream.Close()
         ' Rewound so the formatter deserializes from the first byte.
         ms.Seek(0, System.IO.SeekOrigin.Begin)
         responseStream = ms
