@@ -226,7 +226,9 @@ Public Class ReportAuxiliarTable
                 Dim app As New ApplicationService
                 Throw New Exception(app.GetMessageText("Se ha producido el siguiente error en el vínculo a datos de la tabla auxiliar. No se ha podido obtener el campo de enlace."))
             Else
-                If fromDataTable.Columns.Contains(mLinkFieldName) Then
+                If fromDataTable Is Nothing Then
+                    Return auxTable
+                ElseIf fromDataTable.Columns.Contains(mLinkFieldName) Then
                     ' The link type is taken from the source column, not from the entity key,
                     ' so the column's actual type decides which link column is filled.
                     mLinkFieldType = fromDataTable.Columns(mLinkFieldName).DataType
@@ -271,7 +273,9 @@ Public Class ReportAuxiliarTable
                 row(ProcessKey) = mProcess
 
                 ' establece valor para el campo del enlace
-                If mLinkFieldType Is GetType(Int32) Then
+                If mLinkFieldType Is GetType(Int32) OrElse mLinkFieldType Is GetType(Int16) _
+                    OrElse mLinkFieldType Is GetType(Int64) OrElse mLinkFieldType Is GetType(Byte) _
+                    OrElse mLinkFieldType Is GetType(Decimal) Then
                     row(NumericLinkKey) = srcRow(mLinkFieldName)
                     row(TextLinkKey) = DBNull.Value
                 ElseIf mLinkFieldType Is GetType(String) Then
@@ -343,7 +347,7 @@ Public Class ReportAuxiliarTable
             End If
         Catch ex As Exception
             Dim app As New ApplicationService
-            Throw New Exception(ParseFormatString(app.GetMessageText("Se ha producido el siguiente error en el proceso de eliminación de registros en la tabla de impresión auxiliar: "), ex.Message))
+            Throw New Exception(app.GetMessageText("Se ha producido el siguiente error en el proceso de eliminación de registros en la tabla de impresión auxiliar: ") & ex.Message)
         End Try
     End Sub
 
