@@ -278,7 +278,7 @@ Public Class ReportManager
            Dim data() As Byte = appService.GetReport(mReport.ReportData, ExpertisApp.SessionDescriptor.ReportExecutionMode)
            ' In thin mode the server data is treated as PDF, which is why the save dialog and
            ' the file name force .pdf.
-           Dim filename As String = If(Me.mExportOptions.ExportToDiskFile.DiskFileName, Me.mReport.FileName)
+           Dim filename As String = If(String.IsNullOrEmpty(Me.mExportOptions.ExportToDiskFile.DiskFileName), Me.mReport.FileName, Me.mExportOptions.ExportToDiskFile.DiskFileName)
            If Me.mExportOptions.ExportType = ReportExportDestinationType.DiskFile Then
                finaliceProgress = True
                If Me.mExportOptions.ShowExportToDiskDialog Then
@@ -295,7 +295,7 @@ Public Class ReportManager
                End If
                ' A full path chosen in the dialog keeps its directory. A bare default name
                ' goes to the temp folder with a tick suffix.
-               Dim realDiskFile As String = GetDownloadFilename(Me.mExportOptions.ExportToDiskFile.DiskFileName, ReportExportFormatType.PDF)
+               Dim realDiskFile As String = GetDownloadFilename(If(String.IsNullOrEmpty(Me.mExportOptions.ExportToDiskFile.DiskFileName), filename, Me.mExportOptions.ExportToDiskFile.DiskFileName), ReportExportFormatType.PDF)
                WriteBytesToFile(data, realDiskFile)
            ElseIf Me.mExportOptions.ExportType = ReportExportDestinationType.Mail Then
                finaliceProgress = True
@@ -387,16 +387,20 @@ Public Class ReportManager
    End Sub
 
    ''' <summary>
-   ''' Errors here are swallowed, and the first failing step skips the remaining steps in the
-   ''' Try. The report pointer is closed regardless, outside the Try.
+   ''' An error deleting the auxiliary records is shown to the user, and the profile view is
+   ''' dropped regardless. The report pointer is closed regardless, outside the Try.
    ''' </summary>
    Private Sub FinalizeProcess()
        Try
            DeleteTemporalReportFile(Me.mDownloadPath)
            DeleteTemporalReportFile(Me.mTemporalMailAtachmentPath)
            DeleteAuxiliarTableRecords()
-           DeleteTemporalProfileFilterView()
        Catch ee As Exception
+           ExpertisApp.GenerateMessage("{0}", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, ee.Message)
+       End Try
+       Try
+           DeleteTemporalProfileFilterView()
+       Catch
        End Try
        ' After this, ReportSource returns Nothing.
        If Not Me.mReport.ReportPointer Is Nothing Then
@@ -410,7 +414,7 @@ Public Class ReportManager
                Me.mReport.AuxiliarTable.DeleteData()
            Catch e As Exception
                Dim service As New BE.ApplicationService
-               ' The error is rethrown with translated text, but FinalizeProcess swallows it.
+               ' The error is rethrown with translated text, and FinalizeProcess shows it.
                Throw New Exception(ParseFormatString(service.GetMessageText("Se ha producido el siguiente error en el proceso de eliminación de registros en la tabla de impresión auxiliar: |"), e.Message))
            End Try
        End If
