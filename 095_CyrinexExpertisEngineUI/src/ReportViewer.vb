@@ -118,9 +118,9 @@ Friend Class ReportViewer
         ' A typed value (not in the list) is applied only if it is a whole number from 25 to
         ' 400. Anything else is ignored and the zoom stays as it was.
         If Zoom.GetUIComboBox.NotInList = True Then
-            If IsNumeric(Zoom.GetUIComboBox.SelectedValue) Then
-                If CLng(Zoom.GetUIComboBox.SelectedValue) >= 25 And CLng(Zoom.GetUIComboBox.SelectedValue) <= 400 Then
-                    crv.Zoom(CLng(Zoom.GetUIComboBox.SelectedValue))
+            If IsNumeric(Zoom.GetUIComboBox.Text) Then
+                If CLng(Zoom.GetUIComboBox.Text) >= 25 And CLng(Zoom.GetUIComboBox.Text) <= 400 Then
+                    crv.Zoom(CLng(Zoom.GetUIComboBox.Text))
                 End If
             End If
         Else
@@ -131,7 +131,7 @@ Friend Class ReportViewer
     End Sub
 
     Private Sub ReportViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Zoom.GetUIComboBox.ComboStyle = Janus.Windows.EditControls.ComboStyle.DropDownList
+        Zoom.GetUIComboBox.ComboStyle = Janus.Windows.EditControls.ComboStyle.DropDown
         Zoom.GetUIComboBox.Items.Add("Ancho de página", 1)
         Zoom.GetUIComboBox.Items.Add("Toda la página", 2)
         Zoom.GetUIComboBox.Items.Add("400%", 400)
