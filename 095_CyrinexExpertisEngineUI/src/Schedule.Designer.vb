@@ -153,7 +153,7 @@ Partial Public Class Schedule
         '
         'ccbHora
         '
-        Me.ccbHora.CustomFormat = "hh:mm"
+        Me.ccbHora.CustomFormat = "HH:mm"
         Me.ccbHora.DateFormat = Janus.Windows.CalendarCombo.DateFormat.Custom
         Me.ccbHora.DropDownCalendar.Location = New System.Drawing.Point(0, 0)
         Me.ccbHora.DropDownCalendar.Name = ""
