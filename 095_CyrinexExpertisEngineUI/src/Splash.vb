@@ -115,8 +115,9 @@ Friend Class Splash
         SetHostName(ExpertisApp.HostName)
         Dim ImageFile As String = Path.Combine(ExpertisApp.DefaultImagePath, "SplashImage.png")
         If System.IO.File.Exists(ImageFile) Then
-            Dim BackImage As Image = Image.FromFile(ImageFile)
-            Me.BackgroundImage = New Bitmap(BackImage)
+            Using BackImage As Image = Image.FromFile(ImageFile)
+                Me.BackgroundImage = New Bitmap(BackImage)
+            End Using
             Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         End If
         SetAuthenticationFields()
