@@ -82,7 +82,7 @@ Public Class Tab
             MyBase.VisualStyle = value
         End Set
     End Property
-    <DefaultValue(GetType(Boolean), "False")> _
+    <DefaultValue(GetType(Boolean), "True")> _
     Public Overloads Property UseThemes() As Boolean
         Get
             Return MyBase.UseThemes
@@ -125,15 +125,27 @@ Public Class Tab
     'aplicar la traducción para poder revertir la misma si el usuario quiere activar
     'o desactivar la opción de traducir
     Private _translations() As Cyrinex.Expertis.Engine.TranslationEntry
+    Private _translatedPages() As Object
     ''' <summary>
-    ''' Snapshots the captions once, with one entry per page in page order. With no pages, the array
-    ''' is empty.
+    ''' Snapshots the captions of pages not seen before and keeps the entries of pages already seen,
+    ''' with one entry per page in page order. With no pages, the array is empty.
     ''' </summary>
     Private Sub BuildDesignTexts()
+        Dim oldPages() As Object = _translatedPages
+        Dim oldEntries() As Cyrinex.Expertis.Engine.TranslationEntry = _translations
         ReDim _translations(Me.TabPages.Count - 1)
+        ReDim _translatedPages(Me.TabPages.Count - 1)
         For i As Integer = 0 To Me.TabPages.Count - 1
-            Dim designText As String = Me.TabPages(i).Text
-            _translations(i) = New Cyrinex.Expertis.Engine.TranslationEntry() With {.DesignText = designText}
+            Dim page As Object = Me.TabPages(i)
+            Dim idx As Integer = -1
+            If oldPages IsNot Nothing Then idx = Array.IndexOf(oldPages, page)
+            If idx >= 0 Then
+                _translations(i) = oldEntries(idx)
+            Else
+                Dim designText As String = Me.TabPages(i).Text
+                _translations(i) = New Cyrinex.Expertis.Engine.TranslationEntry() With {.DesignText = designText}
+            End If
+            _translatedPages(i) = page
         Next
     End Sub
 
@@ -141,9 +153,9 @@ Public Class Tab
         ' Skipped in the designer so the captions it serializes stay the design texts.
         If Me.DesignMode Then Return
 
-        ' Built only on the first call. Later calls assume the page count is unchanged since the
-        ' snapshot.
-        If _translations Is Nothing Then Me.BuildDesignTexts()
+        ' Rebuilt on every call so the entries follow the current pages; pages already seen keep
+        ' their snapshot.
+        Me.BuildDesignTexts()
 
         'Traduzco
         For i As Integer = 0 To Me.TabPages.Count - 1
