@@ -159,7 +159,9 @@ Public Class TextBox
         ' Only while disabled, the flat border is drawn one pixel inside the edges. For example, a
         ' 100x20 box gets a rectangle from (0,0) to (99,19).
         If Not Me.Enabled Then
-            e.Graphics.DrawRectangle(New Pen(Me.FlatBorderColor), New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            Using borderPen As New Pen(Me.FlatBorderColor)
+                e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
         End If
     End Sub
 
