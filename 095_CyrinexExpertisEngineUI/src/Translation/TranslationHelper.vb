@@ -26,17 +26,19 @@ Partial Public Class TranslationHelper
 
         Dim userProgram As Program = ExpertisApp.SessionDescriptor.UserPrograms(programID)
 
-        Dim t As New TranslationHelper
+        Using t As New TranslationHelper
         t.Domain = userProgram.Domain
         t.TargetForm = ExpertisApp.GetForm(programID)
+        End Using
 
     End Sub
 
     Public Shared Sub Translate(ByVal form As Form)
 
-        Dim t As New TranslationHelper
+        Using t As New TranslationHelper
         t.Domain = Nothing
         t.TargetForm = form
+        End Using
 
     End Sub
 
