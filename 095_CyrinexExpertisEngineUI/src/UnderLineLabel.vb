@@ -108,10 +108,11 @@ End Property
 
 ' Paint the underline
 Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-    Dim p As New Pen(Settings.FlatBorderColor, 1)
+    Using p As New Pen(Settings.FlatBorderColor, 1)
 
     MyBase.OnPaint(e)
     e.Graphics.DrawLine(p, 1.0F, Me.Height - 1, Me.Width, Me.Height - 1)
+    End Using
 End Sub
 
 End Class
