@@ -45,11 +45,12 @@ Public Class ValidateUser
         Dim strImagePath As String = IO.Path.Combine(ExpertisApp.DefaultImagePath, "SplashImage.png")
         ' Without the file, the designer image and 400x256 size stay.
         If IO.File.Exists(strImagePath) Then
-            Dim image As Image = Image.FromFile(strImagePath)
-            Me.BackgroundImage = New Bitmap(image)
-            ' The borderless form takes the image's size.
-            Me.Width = image.Width
-            Me.Height = image.Height
+            Using image As Image = Image.FromFile(strImagePath)
+                Me.BackgroundImage = New Bitmap(image)
+                ' The borderless form takes the image's size.
+                Me.Width = image.Width
+                Me.Height = image.Height
+            End Using
         End If
 
     End Sub
