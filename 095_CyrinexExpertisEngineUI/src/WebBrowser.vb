@@ -35,6 +35,7 @@ Public Class WebBrowser
             End Try
 
             Try
+                Me.ExportToMail.Enabled = Janus.Windows.UI.InheritableBoolean.False
                 If String.IsNullOrEmpty(m_MainPageUri.LocalPath) = False Then
                     If File.Exists(m_MainPageUri.LocalPath) = True Then
                         ' Si el programa apunta a un programa local, habilitamos el enviar por correo.
