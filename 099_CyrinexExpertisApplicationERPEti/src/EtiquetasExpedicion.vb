@@ -95,9 +95,9 @@ Public Class EtiquetasExpedicion
                     ' counter at 120 gives a two-label line the numbers 120 and 121 and leaves
                     ' the counter at 122. Numbers are spent here, before the report opens, so
                     ' they stay used even if nothing is printed afterwards.
+                    numEtiqueta = 0
                     If Length(drSeleccionado("IdContCodBarras")) > 0 Then
                         Dim dttContador = ContadorParaEtiqueta.SelOnPrimaryKey(drSeleccionado("IdContCodBarras"))
-                        numEtiqueta = 0
                         If Not dttContador Is Nothing AndAlso dttContador.Rows.Count > 0 Then
                             numEtiqueta = dttContador.Rows(0).Item("Contador")
                             dttContador.Rows(0).Item("Contador") += 1
@@ -210,6 +210,7 @@ Public Class EtiquetasExpedicion
                     For Each drvBultos As DataRow In dtBulto.Rows
                         Dim drNuevo As DataRow
 
+                        numEtiqueta = 0
                         If Length(drvAux("IdContCodBarras")) > 0 Then
                             ' This is the same counter step as the non-packing format, run
                             ' once per package. A line with three packages spends three
