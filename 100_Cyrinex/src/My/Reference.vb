@@ -43,7 +43,7 @@ Namespace My
          Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqlhost.example;Initial Catalog=xExpertis50DevBodega;Persist Security Info=Tr"& _ 
-            "ue;User ID=sa;Password=<password>")>  _
+            "ue")>  _
         Public ReadOnly Property xExpertis50DevBodegaConnectionString() As String
             Get
                 ' The indexer key must match the property name exactly. These settings are
