@@ -206,8 +206,11 @@ Public Class MntoRepresentante
                             'muestra la factura de venta
                             lIDFactura = .GetValue(Me.jngFacturas.Columns("IdFactura").Index)
                             Me.Cursor = Cursors.WaitCursor
-                            ExpertisApp.OpenForm("MFACTV", New NumberFilterItem("IDFactura", FilterOperator.Equal, lIDFactura), Nothing, Nothing)
-                            Me.Cursor = Cursors.Default
+                            Try
+                                ExpertisApp.OpenForm("MFACTV", New NumberFilterItem("IDFactura", FilterOperator.Equal, lIDFactura), Nothing, Nothing)
+                            Finally
+                                Me.Cursor = Cursors.Default
+                            End Try
 
                         End If
                     End If
