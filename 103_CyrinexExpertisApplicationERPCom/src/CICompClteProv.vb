@@ -255,6 +255,7 @@ Public Class CICompClteProv
                 [of].ShowDialog()
             Else
                 ExpertisApp.GenerateMessage("Sólo se pueden Desglosar Pagos No Contabilizados, No Agrupados o No Pagados.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
+                odtb.DefaultView.RowFilter = Nothing
                 Exit Sub
             End If
             mblnCancelarConsulta = False
@@ -319,6 +320,7 @@ Public Class CICompClteProv
                 [of].ShowDialog()
             Else
                 ExpertisApp.GenerateMessage("Sólo se pueden Desglosar Cobros No Contabilizados, No Agrupados o en situación de No Negociado.", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Exclamation)
+                odtb.DefaultView.RowFilter = Nothing
                 Exit Sub
             End If
             mblnCancelarConsulta = False
