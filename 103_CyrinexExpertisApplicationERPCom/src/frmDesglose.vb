@@ -340,12 +340,12 @@ Public Class frmDesglose
 
         Dim vTotal As Double = Me.jngConsulta.GetTotal(jngConsulta.Columns("ImpVencimientoA"), Janus.Windows.GridEX.AggregateFunction.Sum)
 
-        ' The total is rounded to the A decimals, so the difference below compares the original
-        ' against a rounded sum.
+        ' The total is rounded to the A decimals, so the difference below compares the original,
+        ' rounded the same way, against a rounded sum.
         Me.FwiImporteTotalA.Value = xRound(vTotal, mlngDecimalesA)
 
         With Me.jngConsulta
-            Dim vDiferencia As Double = Nz(Me.FwiImporteVtoA.Text, 0) - Nz(Me.FwiImporteTotalA.Value, 0)
+            Dim vDiferencia As Double = xRound(Nz(Me.FwiImporteVtoA.Text, 0), mlngDecimalesA) - Nz(Me.FwiImporteTotalA.Value, 0)
 
             ' Any non-zero difference adds a balancing row, whether it is positive or negative.
             ' Example: an original of 1000.00 in A, rows summing to 600.00 and a CambioA of 2 give
@@ -371,7 +371,11 @@ Public Class frmDesglose
                 DtNewRecord("ImpVencimientoA") = vDiferencia
                 ' Unlike the cell-edit path, ImpVencimiento and ImpVencimientoB are not rounded
                 ' here.
-                DtNewRecord("ImpVencimiento") = DtNewRecord("ImpVencimientoA") / DtNewRecord("CambioA")
+                If mdblCambioA Then
+                    DtNewRecord("ImpVencimiento") = DtNewRecord("ImpVencimientoA") / DtNewRecord("CambioA")
+                Else
+                    DtNewRecord("ImpVencimiento") = 0
+                End If
                 DtNewRecord("ImpVencimientoB") = DtNewRecord("ImpVencimiento") * DtNewRecord("CambioB")
                 DtNewRecord("FechaVencimiento") = Me.cblFechaVto.Value
                 DtNewRecord("IDFormaPago") = Me.FwiIdFormaPago.Text
@@ -443,6 +447,7 @@ Public Class frmDesglose
 
         Dim frmLeyenda As New frmLeyenda
         frmLeyenda.ShowDialog(Me)
+        frmLeyenda.Dispose()
 
     End Sub
 
