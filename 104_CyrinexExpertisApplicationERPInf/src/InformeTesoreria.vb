@@ -291,11 +291,10 @@ Public Class InformeTesoreria
     End Sub
 
     ''' <summary>
-    ''' Fired by the year and by both 349 report checkboxes, because the checkboxes decide which
-    ''' declaration sources are queried. LlenarListas also reads fwiDisquete349, but that checkbox
-    ''' is not listed here, so toggling it alone does not reload the lists.
+    ''' Fired by the year, by both 349 report checkboxes and by the 349 file checkbox, because the
+    ''' checkboxes decide which declaration sources are queried.
     ''' </summary>
-    Private Sub ActualizarListasCambiosControles(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fwiAño2.ValueChanged, fwiInformeProv349.CheckedChanged, fwiInformeClte349.CheckedChanged
+    Private Sub ActualizarListasCambiosControles(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fwiAño2.ValueChanged, fwiInformeProv349.CheckedChanged, fwiInformeClte349.CheckedChanged, fwiDisquete349.CheckedChanged
 
         Try
             If IsNumeric(fwiAño2.Value) Then
