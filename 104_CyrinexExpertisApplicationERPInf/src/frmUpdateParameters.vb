@@ -112,9 +112,9 @@ Public Class frmUpdateParameters
             drParam = dtParam.Select("IDParametro='347DECSUST'")
             strValor = ObtenerValorFila(drParam)
             If Not strValor Is Nothing Then
-                ' The stored text must be something CBool accepts, such as "True", "False" or a
-                ' number; other text throws and stops the rest of the load.
-                fwiDeclaSustitutiva.Checked = CBool(strValor)
+                ' An empty value leaves the box unchecked; other stored text must be something CBool
+                ' accepts, such as "True", "False" or a number, or it throws and stops the rest of the load.
+                fwiDeclaSustitutiva.Checked = (strValor.Length > 0 AndAlso CBool(strValor))
             Else : ExpertisApp.GenerateMessage("No existe el parámetro 347DECSUST en la tabla.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
             drParam = dtParam.Select("IDParametro='347CODPAIS'")
@@ -131,7 +131,7 @@ Public Class frmUpdateParameters
             If Not strValor Is Nothing Then
                 ' Unlike the other parameters, a missing 347DEC row gives no warning and leaves
                 ' the combo empty.
-                fwi347Dec.Value = CInt(strValor)
+                If IsNumeric(strValor) Then fwi347Dec.Value = CInt(strValor)
             End If
 
             ' The table is kept only when at least one 347 row exists; otherwise DtParametros
