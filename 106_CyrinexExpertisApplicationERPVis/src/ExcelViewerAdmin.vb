@@ -35,7 +35,7 @@ Public Class ExcelViewerAdmin
             ' False means an elevated shell was started, and closing the MDI parent ends the
             ' current one. This requires the form to be shown as an MDI child.
             If ExcelViewerGeneral.CheckRegistryEntries Then
-                MFileName = ExcelViewerGeneral.CheckFile(Nz(ProgramInfo.Url, String.Empty))
+                If Length(MFileName) = 0 Then MFileName = ExcelViewerGeneral.CheckFile(Nz(ProgramInfo.Url, String.Empty))
                 ' The path is empty when the file dialog was cancelled, and nothing is navigated
                 ' then.
                 If Length(MFileName) > 0 Then
