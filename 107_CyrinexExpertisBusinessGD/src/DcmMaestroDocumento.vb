@@ -193,7 +193,10 @@ Public Class DcmMaestroDocumento
       If data.ActualizarInfo Then
         ' With ActualizarInfo the existing link is reused and only its first row is updated.
         ' Otherwise, or when none exists, a new link row is created.
-        dtDocEntidad = bo.Filter(New NumberFilterItem("IdDocumento", data.IDDocumento))
+        Dim fDE As New Filter
+        fDE.Add("IdDocumento", data.IDDocumento)
+        fDE.Add("Entidad", data.Entidad)
+        dtDocEntidad = bo.Filter(fDE)
       End If
 
       If dtDocEntidad Is Nothing OrElse dtDocEntidad.Rows.Count = 0 Then
@@ -314,7 +317,7 @@ Public Class DcmMaestroDocumento
           ' IDPropiedad is concatenated into a numeric Select expression, and only the first
           ' match is used.
           oRowAct = dtDocProp.Select("IDPropiedad = " & dr("IDPropiedad"))
-          If oRowAct.Length > 0 Then dr("Valor") = oRowAct(0)("Valor")
+          If TieneCamposBackup AndAlso oRowAct.Length > 0 Then dr("Valor") = oRowAct(0)("Valor")
         Next
         bo.Update(dt)
       Else
@@ -350,12 +353,13 @@ Public Class DcmMaestroDocumento
       Dim oRow As DataRow
       For Each dr As DataRow In data.PK.Rows
         oRow = dt.NewRow
+        Contador = 1
         oRow("IDdocEntidad") = AdminData.GetAutoNumeric
         oRow("Entidad") = data.Entidad
         oRow("IDDocumento") = data.IDDocumento
         For Each dc As DataColumn In data.PK.Columns
           oRow("Campo" & Contador) = dc.ColumnName
-          oRow("Valor" & Contador) = data.PK.Rows(0).Item(dc.ColumnName)
+          oRow("Valor" & Contador) = dr.Item(dc.ColumnName)
           Contador += 1
         Next
         dt.Rows.Add(oRow)
@@ -483,6 +487,7 @@ Public Class DcmMaestroDocumento
       ' The ID is read from the saved row, because new rows get their key from the update tasks.
       oData.IDDocumento = dt.Rows(0)("IDDocumento")
       oData.IDTipoDocumento = data.IDTipoDocumento
+      If data.IDTipoDocumento = -1 AndAlso Length(dt.Rows(0)("IDTipoDocumento")) > 0 Then oData.IDTipoDocumento = dt.Rows(0)("IDTipoDocumento")
       oData.DtPK = data.EntidadDocumento
       oData.Entidad = data.EntidadDoc
       oData.ActualizarInfo = True
@@ -774,7 +779,7 @@ End Function
 
 ''' <summary>
 ''' Finds the entity row whose configured fields match the ";"-separated values and returns its
-''' first primary-key column. Any failure, including an exception, gives an empty string.
+''' first primary-key column. A missing input or no match gives an empty string; errors are raised.
 ''' </summary>
 <Task()> Public Shared Function ObtenerIDEntidad(ByVal info As DataObtenerEntidad, ByVal services As ServiceProvider) As String
   Dim f As New Filter
@@ -852,8 +857,7 @@ End Function
           f.Clear()
 
           ' Values pair with fields by position. Fewer values than fields filters on the leading
-          ' fields only. More values than fields throws here, and the catch below turns that
-          ' into an empty result.
+          ' fields only. More values than fields throws here, and the error reaches the caller.
           For i = 0 To ltValores.Count - 1 Step 1
             f.Add(ltCampos(i), ltValores(i))
           Next
@@ -881,7 +885,7 @@ End Function
       Return String.Empty
     End If
   Catch ex As Exception
-    Return String.Empty
+    Throw
   End Try
 
 End Function
