@@ -140,7 +140,7 @@ Public Class DcmPropiedad
                 Dim Dt As DataTable
                 Dim BoPropiedad As New DcmPropiedad
                 Dim Flt As New Filter
-                Flt.Add(New NumberFilterItem("IDPropiedad", IDPropiedad))
+                Flt.Add(New NumberFilterItem("IDPropiedad", FilterOperator.NotEqual, IDPropiedad))
                 Flt.Add(New NumberFilterItem("IDTipoDocumento", IDTipoDocumento))
                 Dim SortExpr As String = Field & " DESC"
                 Dt = BoPropiedad.Filter(Flt, SortExpr)
