@@ -247,7 +247,7 @@ Public Class DcmDocumentoRelacion
     End Sub
 
     ''' <summary>
-    ''' Runs for every updated row, not only added ones. When the pair is found, a mirrored row
+    ''' Runs for every updated row, not only added ones. When no mirrored row exists yet, one
     ''' with the two document IDs swapped is saved, so the link can be reached from either
     ''' document.
     ''' </summary>
@@ -256,12 +256,13 @@ Public Class DcmDocumentoRelacion
         Dim objFilter As New Filter
         Dim obj As New DcmDocumentoRelacion
 
-        objFilter.Add("IDDocumento", data("IDDocumento"))
-        objFilter.Add("IDDocumento2", data("IDDocumento2"))
+        objFilter.Add("IDDocumento", data("IDDocumento2"))
+        objFilter.Add("IDDocumento2", data("IDDocumento"))
         dt = obj.Filter(objFilter)
 
-        If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+        If dt Is Nothing OrElse dt.Rows.Count = 0 Then
             dt = obj.AddNewForm
+            dt.Rows(0)("IDLineaDocumentoRelacion") = AdminData.GetAutoNumeric()
             dt.Rows(0)("IdDocumento") = data("IDDocumento2")
             dt.Rows(0)("IDDocumento2") = data("IDDocumento")
             BusinessHelper.UpdateTable(dt)
