@@ -89,6 +89,7 @@ Public Class MntoMoneda
         mCambios.mIDMonedaA = mMonedaA.ID
         mCambios.mIDMonedaB = mMonedaB.ID
         mCambios.ShowDialog()
+        mCambios.Dispose()
 
         ' Requery so any rates edited in the history show up here.
         Me.Requery.InvokeOnClick()
