@@ -26,11 +26,10 @@ Public Class frmHistoricoMoneda
     Private Sub cmbAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAceptar.Click
         Try
             UpdateData(True)
-
+            Me.DialogResult = DialogResult.OK
         Catch ex As Exception
-
+            ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
-        Me.DialogResult = DialogResult.OK
 
     End Sub
 
@@ -75,7 +74,8 @@ Public Class frmHistoricoMoneda
 
         ' With rows loaded, the date range filters the loaded table's view. With no rows, the grid
         ' is requeried by IDMoneda instead and the date boxes are not applied.
-        If gridHistoricoMoneda.RowCount > 0 Then
+        Dim dtLoaded As DataTable = TryCast(gridHistoricoMoneda.DataSource, DataTable)
+        If dtLoaded IsNot Nothing AndAlso dtLoaded.Rows.Count > 0 Then
             gridHistoricoMoneda.RequeryManually = False
 
             ' The old filter is cleared first, so emptying both date boxes shows every row again.
