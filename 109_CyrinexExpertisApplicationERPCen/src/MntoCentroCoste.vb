@@ -123,10 +123,10 @@ Public Class MntoCentroCoste
         Else
             For i = 1 To MIntNiveles
                 If Global.Cyrinex.Expertis.Engine.Length(SubGrid.GetValue("IDAnalitica" & i)) = 0 Then
-                    ' An empty segment is padded with "@" repeated once per configured level.
+                    ' An empty segment is padded with "@" up to the segment's MaxLength.
                     ' With 3 levels and segments "ABC", "", "GHI", the code becomes
                     ' "ABC@@@GHI".
-                    SubGrid.SetValue("IDAnalitica" & i, New String("@", MIntNiveles))
+                    SubGrid.SetValue("IDAnalitica" & i, New String("@", SubGrid.Columns("IDAnalitica" & i).MaxLength))
                 End If
                 ' Each segment, padded or not, is also copied to the matching IDAnalitica
                 ' column of the main grid row, so those columns match the composed code.
