@@ -130,7 +130,7 @@ Public Class CIIncidencias
     ''' own title.
     ''' </summary>
     Public Function AbrirFormObservaciones(ByVal strTexto As String, ByVal blnSoloLectura As Boolean, Optional ByVal Caption As String = Nothing) As String
-        Dim frm As New FormularioTexto()
+        Using frm As New FormularioTexto()
 
         If Caption IsNot Nothing Then
             frm.Text = Caption
@@ -142,6 +142,7 @@ Public Class CIIncidencias
         frm.ShowDialog()
 
         Return frm.Texto
+        End Using
     End Function
 
     Public Overrides Sub UpdateData(Optional ByVal EndCurrentEdit As Boolean = True)
@@ -149,7 +150,7 @@ Public Class CIIncidencias
         UI.ExpertisApp.ExecuteTask(Of DataTable)(AddressOf Business.Help.HelpOnline.Update, CType(Grid.DataSource, DataTable))
     End Sub
     Private Sub AccionNuevaPregunta()
-        Dim frm As New frmNuevaConsultaOnline()
+        Using frm As New frmNuevaConsultaOnline()
         If frm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
 
@@ -161,6 +162,7 @@ Public Class CIIncidencias
             Execute()
 
         End If
+        End Using
     End Sub
 #End Region
 
