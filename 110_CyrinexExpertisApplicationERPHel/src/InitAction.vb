@@ -9,6 +9,8 @@ Imports Janus.Windows.UI.CommandBars
 Public Class InitAction
     Implements Cyrinex.Expertis.Engine.ILoginAction
 
+    Private mMenuAdded As Boolean
+
     ''' <summary>
     ''' Only hooks FormClosed on the forms open at login. The menu entries are added later, when one
     ''' of those forms closes. Always returns True.
@@ -32,13 +34,14 @@ Public Class InitAction
                 Exit For
             End If
         Next
-        If Not frm Is Nothing Then
+        If Not frm Is Nothing AndAlso Not mMenuAdded Then
             For Each ctrl As Control In frm.Controls
                 If TypeOf (ctrl) Is UIRebar Then
                     For Each ctrlI As Control In ctrl.Controls
                         If ctrlI.Name = "MenuBar" Then
                             'Menú Ayuda
                             AddMenuItem(ctrlI)
+                            mMenuAdded = True
                             ' Leaves only the MenuBar loop, and the outer loop over other rebars
                             ' continues. Installations that are not SaaS get only the Ayuda entry.
                             If Not New Business.General.Parametro().ExpertisSAAS() Then Exit For
