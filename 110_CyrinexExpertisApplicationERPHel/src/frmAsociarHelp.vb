@@ -76,6 +76,7 @@ Public Class frmAsociarHelp
 
         If Not mdtProgramItemHelps Is Nothing Then
             For Each oDR As DataRow In mdtProgramItemHelps.Rows
+                If oDR.RowState = DataRowState.Deleted Then Continue For
                 ' Appending String.Empty turns a DBNull description into an empty caption instead
                 ' of failing.
                 oNode = oPadre.Nodes.Add(oDR("DescHelp") & String.Empty)
@@ -195,9 +196,13 @@ Public Class frmAsociarHelp
             oTagHelp = CType(node.Tag, TagGeneralHelp)
             oDR("IDHelp") = oTagHelp.IDHelp
             oDR("DescHelp") = oTagHelp.DescHelp
-            ' The new help gets the next order under the target. For example, a target with 3
-            ' children gives Orden 3.
-            oDR("Orden") = ArbolHelpProgram.SelectedNode.Nodes.Count
+            ' The new help gets the order after the highest one under the target. For example,
+            ' children with Orden 0 to 2 give Orden 3.
+            Dim iOrden As Integer = 0
+            For Each oChild As TreeNode In ArbolHelpProgram.SelectedNode.Nodes
+                iOrden = Math.Max(iOrden, CType(oChild.Tag, TagProgramHelp).Order + 1)
+            Next
+            oDR("Orden") = iOrden
             oDR("Type") = mNodeType
             mdtProgramItemHelps.Rows.Add(oDR)
 
