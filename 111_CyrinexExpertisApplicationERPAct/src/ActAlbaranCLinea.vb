@@ -279,7 +279,7 @@ Public Class ActAlbaranCLinea
         Dim dataNueva As BusinessData
         Dim drNueva As DataRow
 
-        If mSeries.ShowDialog(New String() {CStr(Grid.Value("IDLineaAlbaran"))}) = System.Windows.Forms.DialogResult.OK Then
+        Dim strIDLineaActual As String = CStr(Grid.Value("IDLineaAlbaran"))
             ' The current line is unchecked here. If the split is saved, it is checked again by ID
             ' together with the new lines.
             Grid.UnCheckRecord(Grid.GetRow().Position)
@@ -376,8 +376,7 @@ Public Class ActAlbaranCLinea
             End If
             ' Discards the serials held for the line, so the next opening of the dialog starts
             ' empty.
-            mSeries.SerieCollection.RemoveAt(New String() {CStr(Grid.Value("IDLineaAlbaran"))})
-        End If
+            mSeries.SerieCollection.RemoveAt(New String() {strIDLineaActual})
     End Sub
 
     Private Sub ActAlbaranCLinea_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
