@@ -51,6 +51,7 @@ Public Class AnalisisFinca
   Protected Overrides Sub RefreshData(Optional ByVal Action As Engine.DataProviderActions = CType(6, Engine.DataProviderActions), Optional ByVal EnableEditEvents As Boolean = True)
 
     tvwFincas.Nodes.Clear()
+    If Not mFincasSeleccion Is Nothing Then mFincasSeleccion.Clear()
     grdVariables.DataSource = Nothing
 
     mFincas = (New BdgFinca).Filter()
@@ -188,6 +189,7 @@ Public Class AnalisisFinca
     Catch exWord As Exception
       ExpertisApp.GenerateMessage(exWord.Message, MessageBoxButtons.OK, MessageBoxIcon.Stop)
     Finally
+      If Not dynWord Is Nothing Then dynWord.Quit()
       dynWord = Nothing
     End Try
   End Sub
@@ -283,6 +285,7 @@ Public Class AnalisisFinca
               ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
               Cursor = Cursors.Default
+              mMatrizSeleccion.Clear()
             End Try
           End If
         End If
@@ -544,6 +547,10 @@ Public Class AnalisisFinca
 
     Catch ex As Exception
       ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+      If Not xlApp Is Nothing Then
+        xlApp.DisplayAlerts = False
+        xlApp.Quit()
+      End If
     Finally
       xlChartObj = Nothing : xlChart = Nothing : xlRange = Nothing : xlSheetG = Nothing : xlSheetD = Nothing : xlBook = Nothing : xlApp = Nothing
     End Try
@@ -666,6 +673,10 @@ Public Class AnalisisFinca
 
     Catch ex As Exception
       ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
+      If Not xlApp Is Nothing Then
+        xlApp.DisplayAlerts = False
+        xlApp.Quit()
+      End If
     Finally
       xlSheetD = Nothing : xlBook = Nothing : xlApp = Nothing
     End Try

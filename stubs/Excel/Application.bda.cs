@@ -19,6 +19,13 @@ namespace Excel
         {
             get { return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft", "Templates") + Path.DirectorySeparatorChar; }
         }
+
+        /// <summary>Whether Excel asks before closing unsaved workbooks; nothing asks here.</summary>
+        public bool DisplayAlerts { get; set; } = true;
+
+        /// <summary>Ends the automation server (116 AnalisisFinca quits the one it started); this
+        /// stand-in runs in the caller's process, so nothing is left to end.</summary>
+        public void Quit() { }
     }
 
     public partial class Workbooks
