@@ -40,6 +40,7 @@ Public Class ActionList
     Private Sub ExecuteCurrentAction()
         If mlngCurrentAction > mActions.Count Then
             mblnRunning = False
+            mlngCurrentAction = 0
         End If
         If Running Then
             Dim Action As IAction
@@ -93,7 +94,9 @@ Public Class ActionList
         End If
     End Sub
     Public Sub Cancel()
-        DisposeActionList()
+        If mActions IsNot Nothing Then
+            DisposeActionList()
+        End If
         mActions = Nothing
         mblnRunning = False
     End Sub
