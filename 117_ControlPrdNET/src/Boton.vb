@@ -76,12 +76,13 @@ Public Class Boton
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         MyBase.OnPaint(e)
         Dim g As Graphics = e.Graphics
-        Dim p As New Pen(m_bordercolor)
-        ' Width - 1 and Height - 1 keep the right and bottom edges visible: a 100x40 button draws
-        ' from 0,0 to 99,39.
-        Dim r As New Rectangle(0, 0, Width - 1, Height - 1)
+        Using p As New Pen(m_bordercolor)
+            ' Width - 1 and Height - 1 keep the right and bottom edges visible: a 100x40 button draws
+            ' from 0,0 to 99,39.
+            Dim r As New Rectangle(0, 0, Width - 1, Height - 1)
 
-        g.DrawRectangle(p, r)
+            g.DrawRectangle(p, r)
+        End Using
 
     End Sub
     '--------------------------------------
