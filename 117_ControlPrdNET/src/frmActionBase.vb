@@ -16,6 +16,7 @@ Public Class frmActionBase
         InitializeComponent()
 
         'Agregar cualquier inicialización después de la llamada a InitializeComponent()
+        Me.KeyPreview = True
 
     End Sub
 
