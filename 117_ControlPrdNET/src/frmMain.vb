@@ -137,9 +137,13 @@ Public Class frmMain
         If Len(btn.Tag) Then
             'Controlo el posible error de que el Tag sea una cadena
             '(podría ocurrir que se refrescara el menú y si lo capturamos dejaría de funcionar la aplicación).
-            On Error Resume Next
-            lngOption = btn.Tag 'Se asigna el valor, si hay error sale de la rutina sin asignarlo.
-            ProcessMenuOption(lngOption)
+            If Integer.TryParse(CStr(btn.Tag), lngOption) Then 'Se asigna el valor, si hay error sale de la rutina sin asignarlo.
+                Try
+                    ProcessMenuOption(lngOption)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
+            End If
         End If
     End Sub
 
