@@ -102,6 +102,8 @@ Public Class frmSelCantidad
             mlngBotonSelected = nIndex
             mstrIDIncidencia = CStr(eBoton.Tag)
             eBoton.Selected = Not eBoton.Selected
+        Else
+            mstrIDIncidencia = String.Empty
         End If
         ''There is no sense because pnlBody_paint set mlngBotonSelected to -1.
         If (eBoton.Selected) Then
