@@ -127,7 +127,12 @@ Partial Public Class frmSelOrden
             Dim objFilter As New Filter
             Dim dvOrden As DataView
 
-            objFilter.Add(New FilterItem("NOrden", CInt(txtNOrden.Text)))
+            Dim intNOrden As Integer
+            If Not Integer.TryParse(txtNOrden.Text, intNOrden) Then
+                btnOk.Enabled = False
+                Exit Sub
+            End If
+            objFilter.Add(New FilterItem("NOrden", intNOrden))
             ' Establecemos el filtro del grid de Orden
             dvOrden = CType(gridOrden.DataSource, DataView)
             dvOrden.RowFilter = objFilter.Compose(New AdoFilterComposer)
