@@ -50,6 +50,7 @@ Public Class frmSelRechazo
 
 		' Picks up rejects already entered for this run. This may be Nothing.
 		mdtOFControlRechazo = CType(Me.ParentForm, frmMain).dtOFControlRechazo
+		If Not mdtOFControlRechazo Is Nothing Then Sumar()
 
 	End Sub
 #End Region
