@@ -82,6 +82,7 @@ Public Class MntoObservacion
             If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 grid.SetValue("DescObservacion", f.Texto)
             End If
+            f.Dispose()
         End If
     End Sub
 End Class
