@@ -152,6 +152,9 @@ Public Class BdgCIHistoricoCosteArticuloVino
                 hsParams.Add("FechaHasta", .GetValue("FechaCalculo"))
             End If
 
+            ' Without a wine on the row there is nothing to break down.
+            If .GetValue("IDVino") Is Nothing OrElse IsDBNull(.GetValue("IDVino")) Then Exit Sub
+
             Const strInforme As String = "BDGCOSTE"
 
             ' If the form is already open, we close it and then open it again with this row's wine
