@@ -31,7 +31,7 @@ Public Class FrmMain
     ''' </summary>
     Private Sub ProcesarEstilos(ByRef DataCont As Control)
         Dim D As Control
-        Dim DF As New Font("Verdana", 18, FontStyle.Bold)
+        Static DF As New Font("Verdana", 18, FontStyle.Bold)
 
         For Each D In DataCont.Controls
             If TypeOf D Is Expertis.Engine.UI.Frame OrElse TypeOf D Is SplitContainer Then
@@ -90,6 +90,7 @@ Public Class FrmMain
 
                 Me.ULblDescArticulo.Text = dtRes.Rows(0).Item("DescArticulo")
                 Me.TxtArticulo.Text = dtRes.Rows(0).Item("IDArticulo")
+                Me.TxtCodigoBarras.Text = Nz(dtRes.Rows(0).Item("CodigoBarras"), String.Empty)
                 Me.MBlnGestLotes = dtRes.Rows(0).Item("GestionStockPorLotes")
 
                 ' Obtenemos los proveedores del artículo
@@ -99,6 +100,9 @@ Public Class FrmMain
                 ' ignored.
                 ArtProvFilt.Add("Principal", FilterOperator.Equal, 1)
                 Dim dtArtProv As DataTable = New ArticuloProveedor().Filter(ArtProvFilt, Nothing, Nothing)
+                Me.TxtRefProveedor.Text = String.Empty
+                Me.ULblIDProveedorPrincipal.Text = String.Empty
+                Me.ULblDescProveedorPrincipal.Text = String.Empty
                 If Not dtArtProv Is Nothing AndAlso dtArtProv.Rows.Count > 0 Then
                     Me.TxtRefProveedor.Text = Nz(dtArtProv.Rows(0).Item("RefProveedor"), String.Empty)
                     Dim dtProv As DataTable = New Proveedor().SelOnPrimaryKey(dtArtProv.Rows(0).Item("IDProveedor"))
@@ -109,6 +113,18 @@ Public Class FrmMain
                     End If
                 End If
 
+            Else
+                Me.MyMessage.ModoBotones = frmMessage.enumModoBotones.ModoCerrar
+                Me.MyMessage.Title = "Error Búsqueda Artículo"
+                Me.MyMessage.Message = "No se ha encontrado el Artículo."
+                Me.MyMessage.ShowDialog()
+
+                Me.TxtArticulo.Text = String.Empty
+                Me.ULblDescArticulo.Text = String.Empty
+                Me.TxtRefProveedor.Text = String.Empty
+                Me.ULblIDProveedorPrincipal.Text = String.Empty
+                Me.ULblDescProveedorPrincipal.Text = String.Empty
+                Me.MBlnGestLotes = False
             End If
         ElseIf Length(Me.TxtRefProveedor.Text) > 0 Then
             Dim dtArtProv As DataTable
@@ -203,6 +219,7 @@ Public Class FrmMain
         If VfrmBuscador.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim VdttResultados As DataTable = VfrmBuscador.Resultado
 
+            Me.TxtCodigoBarras.Text = String.Empty
             Me.TxtArticulo.Text = VdttResultados.Rows(0).Item("IDArticulo")
 
             Me.TxtAlmacen.Focus()
@@ -515,7 +532,7 @@ Public Class FrmMain
 
     ''' <summary>
     ''' Runs on every activation, so the fonts are reapplied each time the form regains focus, with
-    ''' a new Font each time.
+    ''' the same Font each time.
     ''' </summary>
     Private Sub FrmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.ProcesarEstilos(Me)
@@ -608,6 +625,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub TxtArticulo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtArticulo.Validated
+        Me.TxtCodigoBarras.Text = String.Empty
         Me.SearchArticulo()
     End Sub
 
