@@ -267,6 +267,12 @@ Public Class frmBuscador
         Me.GrdResult.DataSource = Nothing
     End Sub
 
+    Private Sub LiberarEtiqueta(ByVal lbl As Control)
+        Dim f As Font = lbl.Font
+        lbl.Dispose()
+        If f IsNot Nothing Then f.Dispose()
+    End Sub
+
 #End Region
 
 #Region " Events "
@@ -366,6 +372,7 @@ Public Class frmBuscador
             For Each c As Control In TxtBuscar.Controls
                 If TypeOf c Is Label Then
                     TxtBuscar.Controls.Remove(c)
+                    LiberarEtiqueta(c)
                     Exit For
                 End If
             Next
@@ -373,8 +380,13 @@ Public Class frmBuscador
             For Each c As Control In PnlSearch.Controls
                 If TypeOf (c) Is Button Then
                     If CType(c, Button).Controls.Count > 0 Then
+                        Dim mHijos(CType(c, Button).Controls.Count - 1) As Control
+                        CType(c, Button).Controls.CopyTo(mHijos, 0)
                         ' Clears every child control of the button, not just the hint label.
                         CType(c, Button).Controls.Clear()
+                        For Each h As Control In mHijos
+                            If TypeOf h Is Label Then LiberarEtiqueta(h)
+                        Next
                     End If
                 End If
             Next
@@ -383,6 +395,7 @@ Public Class frmBuscador
                 For Each c As Control In GrdResult.Controls
                     If TypeOf c Is Label Then
                         GrdResult.Controls.Remove(c)
+                        LiberarEtiqueta(c)
                         Exit For
                     End If
                 Next
