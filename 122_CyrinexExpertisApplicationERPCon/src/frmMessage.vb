@@ -56,12 +56,19 @@ Public Class frmMessage
         End Set
     End Property
 
+    Private TituloFont As Drawing.Font
+    Private MessageFont As Drawing.Font
+
     Private Sub LoadFonts()
         Dim Font As Drawing.Font
         Font = New Drawing.Font("Verdana", 10, Drawing.FontStyle.Bold)
         Me.LblTitulo.Font = Font
+        If TituloFont IsNot Nothing Then TituloFont.Dispose()
+        TituloFont = Font
         Font = New Drawing.Font("Verdana", 14, Drawing.FontStyle.Bold)
         Me.LblMessage.Font = Font
+        If MessageFont IsNot Nothing Then MessageFont.Dispose()
+        MessageFont = Font
     End Sub
 
     ''' <summary>
@@ -72,13 +79,16 @@ Public Class frmMessage
     End Sub
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ' Base handling runs for every key before the F9 and F10 shortcuts below.
-        MyBase.ProcessDialogKey(keyData)
+        Dim Handled As Boolean = MyBase.ProcessDialogKey(keyData)
         Select Case keyData
             Case Keys.F10
                 Me.BtnCancelar.PerformClick()
+                Handled = True
             Case Keys.F9
                 Me.BtnAceptar.PerformClick()
+                Handled = True
         End Select
+        Return Handled
     End Function
 
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
