@@ -143,10 +143,10 @@ Partial Public Class MntoConsultaPV
         If Not Me.DesignMode Then
             LoadEnums()
             LoadGridActions()
-            LoadParams()
             ' LoadEnums runs before this, so the state combos already have their enum data source
             ' when defaults are assigned to them.
             InitFilterCriteria()
+            LoadParams()
         End If
     End Sub
 
