@@ -35,7 +35,9 @@ Public Class CIPendientePorArticulo
         DTParam = Parametro.SelOnPrimaryKey("ALM_PREDET")
         ' Appending String.Empty turns a DBNull Valor into an empty string, so the Length check in
         ' AplicarFiltros covers a null parameter too.
-        StrAlmPred = DTParam.Rows(0)("Valor") & String.Empty
+        If Not DTParam Is Nothing AndAlso DTParam.Rows.Count > 0 Then
+            StrAlmPred = DTParam.Rows(0)("Valor") & String.Empty
+        End If
     End Sub
 
     Private Function AplicarFiltros(ByVal FilDatos As Filter) As DataTable
@@ -109,7 +111,7 @@ Public Class CIPendientePorArticulo
                     End If
 
                     'Para cada articulo completamos todos sus datos
-                    Do While DTPedidos.Rows(i)("IDArticulo") = name AndAlso DTPedidos.Rows(i)("IDAlmacen") = StrAlmArt1 AndAlso i <= DTPedidos.Rows.Count - 1 'Si es el mismo articulo no hay que cargar el stock físico
+                    Do While DTPedidos.Rows(i)("IDArticulo") = name AndAlso (DTPedidos.Rows(i)("IDAlmacen") & String.Empty) = StrAlm AndAlso i <= DTPedidos.Rows.Count - 1 'Si es el mismo articulo no hay que cargar el stock físico
 
                         '##############################################################
                         ' Introduciomos los valores de la consulta  del pedido
@@ -177,7 +179,7 @@ Public Class CIPendientePorArticulo
                     End If
 
                     'Para cada articulo completamos todos sus datos
-                    Do While DTProgramas.Rows(j)("IDArticulo") = name1 AndAlso DTProgramas.Rows(j)("IDAlmacen") = StrAlmArt1 AndAlso j <= DTProgramas.Rows.Count - 1 'Si es el mismo articulo no hay que cargar el stock físico
+                    Do While DTProgramas.Rows(j)("IDArticulo") = name1 AndAlso (DTProgramas.Rows(j)("IDAlmacen") & String.Empty) = StrAlm1 AndAlso j <= DTProgramas.Rows.Count - 1 'Si es el mismo articulo no hay que cargar el stock físico
 
                         '##############################################################
                         ' Introduciomos los valores de la consulta  del programa
