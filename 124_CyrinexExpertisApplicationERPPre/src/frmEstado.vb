@@ -32,9 +32,9 @@ Public Class frmEstado
     End Sub
 
     Private Sub cmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAceptar.Click
-        Me.mblnCancel = False
         ' The dialog closes only when a status is selected.
         If Length(Me.FwiEstado.Value) > 0 Then
+            Me.mblnCancel = False
             Me.Close()
         Else
             ExpertisApp.GenerateMessage("El Estado se ha cambiado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
