@@ -388,6 +388,8 @@ Public Class frmDesviacion
     ''' </summary>
     Private Sub GridDesv_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles GridDesv.FormattingRow
 
+        If IsDBNull(e.Row.Cells.Item("Cantidad3").Value) Then Exit Sub
+
         If e.Row.Cells.Item("Cantidad3").Value > 0 Then
             e.Row.Cells.Item("Cantidad3").FormatStyle = GridDesv.FormatStyles("FormatStyleVerde")
         ElseIf e.Row.Cells.Item("Cantidad3").Value < 0 Then
