@@ -359,6 +359,7 @@ Public Class MntoCosteStd
             frmDesviacion.TxtArticulo.Text = Me.UsrGroup.txtIDArticulo.Text
             frmDesviacion.MStrArticulo = Me.UsrGroup.txtIDArticulo.Text
             frmDesviacion.ShowDialog()
+            frmDesviacion.Dispose()
 
         Else
             ExpertisApp.GenerateMessage("No hay información suficiente para ejcutar el proceso", MessageBoxButtons.OK, MessageBoxIcon.Warning)
