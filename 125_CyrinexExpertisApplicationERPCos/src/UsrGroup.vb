@@ -2,6 +2,7 @@ Public Class UsrGroup
     Inherits System.Windows.Forms.UserControl
 
     Dim mDataSource As Object
+    Dim mTable As DataTable
 #Region " Windows Form Designer generated code "
     Public Sub new()
         MyBase.New()
@@ -13,13 +14,14 @@ Public Class UsrGroup
 #End Region
     Public Property DataSource() As DataTable
         Get
-            Return mDataSource
+            Return mTable
         End Get
         Set(ByVal Value As DataTable)
             If Not (Value Is Nothing) Then
                 ' Only the first row is bound; an empty table makes Rows(0) throw, and a Nothing
                 ' value leaves the current bindings and figures as they were.
                 Me.mDataSource = New Cyrinex.Expertis.Engine.UI.BindingRow(Value.Rows(0))
+                Me.mTable = Value
 
                 ' The header, standard frame and latest frame are rebound on every assignment, so
                 ' each control follows the newest row.
@@ -226,6 +228,7 @@ Public Class UsrGroup
             .txtCostesIndirectosUlt.Text = 0
             .txtCostesFijosUlt.Text = 0
             .txtCostesVariablesUlt.Text = 0
+            CostesTotales()
         End With
 
     End Sub
