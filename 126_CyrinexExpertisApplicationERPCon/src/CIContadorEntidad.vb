@@ -154,7 +154,7 @@ Public Class CIContadorEntidad
 					If DataRows.GetLength(0) > 0 Then
 						Dim i As Integer
 						For i = 0 To DataRows.GetUpperBound(0)
-							DataRows(i).Item("Predeterminado") = False
+							If DataRows(i).Item("IDContador").ToString <> IDContador Then DataRows(i).Item("Predeterminado") = False
 						Next
 					End If
 				End If
