@@ -16,6 +16,7 @@ Public Class ActionSincronizarCuentas
         Dim bReturn As DialogResult
 
         frm = New frmConfigSincronizacionCuenta
+        Try
         bReturn = frm.ShowDialog()
 
         If bReturn = DialogResult.OK Then
@@ -54,6 +55,9 @@ Public Class ActionSincronizarCuentas
             ' The cancelled message is shown only when the dialog is not confirmed.
             ExpertisApp.GenerateMessage("Sincronización cancelada.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        Finally
+            frm.Dispose()
+        End Try
 
     End Sub
 
