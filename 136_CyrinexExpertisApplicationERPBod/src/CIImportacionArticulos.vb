@@ -232,7 +232,11 @@ Public Class CIImportacionArticulos
         Dim ConnectionString As String = ConexionTxt(txtExcel.Text)
         If ConnectionString = String.Empty Then Return
         Dim cn As New System.Data.OleDb.OleDbConnection(ConnectionString)
-        cn.Open()
+        Try
+            cn.Open()
+        Catch ex As Exception
+            Return
+        End Try
         Dim dtSchemaTable As DataTable = cn.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, Nothing)
 
         Dim TableName As String = String.Empty
@@ -400,6 +404,7 @@ Public Class CIImportacionArticulos
                             ' The current row's code was cleared at the top of the loop, so this
                             ' scan never matches the row against itself.
                             For Each fil2 In CType(Me.Grid.DataSource, DataTable).Rows
+                                If fil2 Is Fila Then Exit For
                                 If fil2(cnCmpCodigo) = codigoGenerado.IDArticulo Then
                                     Fila("Error") = "El Código está duplicado"
                                 End If
