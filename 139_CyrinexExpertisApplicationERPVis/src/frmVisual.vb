@@ -106,6 +106,7 @@ Public Class frmVisual
             grPnl.TranslateTransform(offSet.X, offSet.Y)
             grPnl.ScaleTransform(fx, fx)
             drawingRect = GetDrawingRectangle(e.X, e.Y)
+            grPnl.Dispose()
 
 
             ' pt is in form coordinates, so the width difference between Panel1 and Panel2 shifts
@@ -192,7 +193,10 @@ Public Class frmVisual
             PaintInitPoint = ptf
             ' This is a direct preview on the panel surface and is not kept. The next Invalidate
             ' repaints from grf, which still lacks the path until a double click finishes it.
-            g.DrawPath(New Pen(Color.Lime), PaintGp)
+            Using pn As New Pen(Color.Lime)
+                g.DrawPath(pn, PaintGp)
+            End Using
+            g.Dispose()
 
         End If
     End Sub
@@ -640,7 +644,7 @@ Public Class frmVisual
 
     Private Sub OpenGrafo(ByVal strFilename As String, Optional ByVal blnInicial As Boolean = False)
         Dim xmls As System.Xml.Serialization.XmlSerializer
-        Dim fs As System.IO.FileStream
+        Dim fs As System.IO.FileStream = Nothing
         Dim settings As System.Xml.XmlReaderSettings
         Try
 
@@ -662,7 +666,9 @@ Public Class frmVisual
             ' definitions or fetching external entities while it is deserialized.
             settings.DtdProcessing = System.Xml.DtdProcessing.Prohibit
             settings.XmlResolver = Nothing
-            grf = CType(xmls.Deserialize(System.Xml.XmlReader.Create(fs, settings)), Grafo)
+            Using rdr As System.Xml.XmlReader = System.Xml.XmlReader.Create(fs, settings)
+                grf = CType(xmls.Deserialize(rdr), Grafo)
+            End Using
             ' grf is already replaced at this point, so the repaint shows the new plan.
             Panel2.Invalidate(Panel2.DisplayRectangle())
         Catch ex As Exception
@@ -675,6 +681,10 @@ Public Class frmVisual
                 Me.mnuPrevious.Enabled = Janus.Windows.UI.InheritableBoolean.True
             End If
             MsgBox(ex.Message)
+        Finally
+            If Not fs Is Nothing Then
+                fs.Close()
+            End If
         End Try
     End Sub
 
