@@ -110,8 +110,9 @@ Public Class CfgEstructuraCaracteristica
             fltDatos.Add(New StringFilterItem("IDComponente", data.IDComponente))
             fltDatos.Add(New NumberFilterItem("IDEstrComp", data.IDEstrComp))
             fltDatos.Add(New NumberFilterItem("Nivel", data.Nivel))
+            fltDatos.Add(New StringFilterItem("IDEstructura", data.IDEstructura))
             Dim bEstrComp As New CfgEstructuraCaracteristica()
-            ' Existing rows for this component, IDEstrComp and Nivel are deleted first, so a
+            ' Existing rows for this component, IDEstrComp, Nivel and structure are deleted first, so a
             ' repeated import replaces the characteristics rather than adding duplicates.
             Dim TablaEstructura As DataTable = bEstrComp.Filter(fltDatos)
             If Not IsNothing(TablaEstructura) AndAlso TablaEstructura.Rows.Count > RowsCount.None Then
