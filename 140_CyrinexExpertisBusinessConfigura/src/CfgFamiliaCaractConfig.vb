@@ -91,7 +91,7 @@ Public Class CfgFamiliaCaractConfig
         If Not dr Is Nothing Then
 
             Dim oFilter As Filter = New Filter
-            oFilter.Add(New StringFilterItem("IDCaracteristica", FilterOperator.Equal, dr("IDCaracteristica")))
+            oFilter.Add(New StringFilterItem("IDCaracteristica", FilterOperator.NotEqual, dr("IDCaracteristica")))
             oFilter.Add(New StringFilterItem("IDFamiliaConfiguracion", dr("IDFamiliaConfiguracion")))
 
             Dim oBoFamiliaCaractValor As New CfgFamiliaCaractConfig
