@@ -336,7 +336,7 @@ Public Class CfgMaestroFormula
                 'el resto de veces devolverá el valor cacheado
                 Dim Cfic As CaractFormulaInfo = dcfic.GetEntity(strPalabra)
 
-                If Not Cfic Is Nothing OrElse Length(Cfic.ID) > 0 Then
+                If Not Cfic Is Nothing AndAlso Length(Cfic.ID) > 0 Then
 
                     If Cfic.EsCaracteristica Then
 
@@ -457,10 +457,10 @@ Public Class CfgMaestroFormula
             posP = data.Formula.IndexOf("(", intPosTabla + 1)
             posF = data.Formula.IndexOf(")", posP + 1)
 
-            strTabla = data.Formula.Substring(intPosTabla, posF - intPosTabla + 1)
+            strTabla = If(posP >= 0 AndAlso posF > posP, data.Formula.Substring(intPosTabla, posF - intPosTabla + 1), String.Empty)
 
             Dim arrTabla() As String = strTabla.Split(New Char() {"(", ",", ")"})
-            If Not arrTabla Is Nothing AndAlso arrTabla.Length > 0 Then
+            If Not arrTabla Is Nothing AndAlso arrTabla.Length > 2 Then
                 If Length(arrTabla(2)) > 0 AndAlso Trim(arrTabla(2)) = Trim(data.IDCaracteristica) Then
                     blnEsCaracteristicaEnTabla = True
                 End If
