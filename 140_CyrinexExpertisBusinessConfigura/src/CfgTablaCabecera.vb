@@ -234,7 +234,7 @@ Public Class CfgTablaCabecera
                             Case enumTipoDato.String
                                 oValorDimension2 = CStr(oValorDimension2)
                             Case enumTipoDato.Number
-                                oValorDimension2 = CDbl(oValorDimension2)
+                                If Length(oValorDimension2) > 0 Then oValorDimension2 = CDbl(oValorDimension2)
                         End Select
                     End If
                 End If
@@ -246,7 +246,7 @@ Public Class CfgTablaCabecera
                     ' A header with no dimensions means there is nothing to look up.
                     Case 0
                         Valor = String.Empty
-                        Exit Function
+                        Return Valor
                     Case 1
                         ' With one dimension only Operador1 is checked, and Operador2 is
                         ' ignored.
@@ -303,10 +303,10 @@ Public Class CfgTablaCabecera
                             valDimension1MAX = dt.Compute("MAX(DesdeDimensionn1)", Nothing)
                             ConstruirFiltroOperador("DesdeDimensionn1", "=", valDimension1MAX, dvFilter)
 
-                            ' The second maximum is taken over the same rows, separately from
-                            ' the first.
+                            ' The second maximum is taken over the rows that hold the first
+                            ' maximum.
                             If n = 2 Then
-                                valDimension2MAX = dt.Compute("MAX(HastaDimensionn2)", Nothing)
+                                valDimension2MAX = dt.Compute("MAX(HastaDimensionn2)", dvFilter.Compose(New AdoFilterComposer))
                                 ConstruirFiltroOperador("HastaDimensionn2", "=", valDimension2MAX, dvFilter)
                             End If
 
