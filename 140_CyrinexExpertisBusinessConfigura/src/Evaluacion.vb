@@ -447,13 +447,15 @@ Public Class Evaluacion
             While mPosIniTabla >= 0
                 mPosInicioParentesis = Formula.IndexOf("(", mPosIniTabla + 1)
                 mPosFinParentesis = Formula.IndexOf(")", mPosInicioParentesis + 1)
+                If mPosInicioParentesis < 0 OrElse mPosFinParentesis < 0 Then Exit While
 
                 'Obtener el numero de linea(s) en Formula para realizar los cambios
                 strTabla = Formula.Substring(mPosIniTabla, mPosFinParentesis - mPosIniTabla + 1)
                 strCodeLineas = strTabla.Split(New Char() {"("c, ","c, ")"c})
                 'La linea completa estará en el indice 0 y los parametros, si existen a partir del indice 1 del array(strCodeLineas)
+                strFormula = strTabla
 
-                If Not Information.IsNothing(strCodeLineas) AndAlso strCodeLineas.Length > 0 Then
+                If Not Information.IsNothing(strCodeLineas) AndAlso strCodeLineas.Length > 4 Then
                     If Length(strCodeLineas(3)) > 0 Then
                         strValor = strCodeLineas(3).Replace(Chr(34), String.Empty)
                     End If
@@ -463,23 +465,20 @@ Public Class Evaluacion
                     End If
 
                     If Length(strValor) > 0 Then
-                        strTabla = UCase(strTabla)
-                        strFormula = strTabla.Replace(UCase(strCodeLineas(3)), UCase(strValor))
+                        strFormula = strFormula.Replace(strCodeLineas(3), strValor)
                     End If
 
                     If Length(strCampo) > 0 Then
-                        strFormula = UCase(strFormula)
-                        strFormula = strFormula.Replace(UCase(strCodeLineas(4)), UCase(strCampo))
+                        strFormula = strFormula.Replace(strCodeLineas(4), strCampo)
                     End If
 
                 End If
 
                 'Cambiamos el codigo de la formula(string)
-                Formula = UCase(Formula)
-                Formula = Formula.Replace(UCase(strTabla), UCase(strFormula))
+                Formula = Formula.Replace(strTabla, strFormula)
 
                 'Avanzamos al siguiente la tabla con el siguiente codigo de la formula
-                mPosIniTabla = Formula.IndexOf("TABLA", mPosIniTabla + 1)
+                mPosIniTabla = Formula.IndexOf("TABLA", mPosIniTabla + 1, StringComparison.CurrentCultureIgnoreCase)
                 mPosInicioParentesis = -1
                 mPosFinParentesis = -1
                 strTabla = String.Empty
@@ -559,12 +558,15 @@ Public Class Evaluacion
         InfoRequestTypeName = GetType(ScriptEvaluadorConfig).FullName
         InfoRequestBaseDirectory = System.AppDomain.CurrentDomain.BaseDirectory
         mobjAppDomain = System.AppDomain.CreateDomain("EvalDomain", Nothing, Nothing, InfoRequestBaseDirectory, False)
-        ObjEval = mobjAppDomain.CreateInstanceAndUnwrap(System.IO.Path.GetFileNameWithoutExtension(System.Reflection.Assembly.GetAssembly(GetType(ScriptEvaluadorConfig)).Location), InfoRequestTypeName)
-        InfoResult = ObjEval.Evaluar(myCode, ProcessServer.ExecuteTask(Of Object, String)(AddressOf GetPathFileError, Nothing, services), InfoRequest)
         Try
-            If Not mobjAppDomain Is Nothing Then System.AppDomain.Unload(mobjAppDomain)
-        Catch ex As Exception
-        End Try 'Puede fallar si se está utilizando para algúna tarea (Esperando la recepción de Mensajes).
+            ObjEval = mobjAppDomain.CreateInstanceAndUnwrap(System.IO.Path.GetFileNameWithoutExtension(System.Reflection.Assembly.GetAssembly(GetType(ScriptEvaluadorConfig)).Location), InfoRequestTypeName)
+            InfoResult = ObjEval.Evaluar(myCode, ProcessServer.ExecuteTask(Of Object, String)(AddressOf GetPathFileError, Nothing, services), InfoRequest)
+        Finally
+            Try
+                If Not mobjAppDomain Is Nothing Then System.AppDomain.Unload(mobjAppDomain)
+            Catch ex As Exception
+            End Try 'Puede fallar si se está utilizando para algúna tarea (Esperando la recepción de Mensajes).
+        End Try
 
         Return InfoResult
     End Function
@@ -583,13 +585,15 @@ Public Class Evaluacion
         InfoRequestTypeName = GetType(ScriptEvaluadorConfig).FullName
         InfoRequestBaseDirectory = System.AppDomain.CurrentDomain.BaseDirectory
         mobjAppDomain = System.AppDomain.CreateDomain("ValidarDomain", Nothing, Nothing, InfoRequestBaseDirectory, False)
-        ObjEval = mobjAppDomain.CreateInstanceAndUnwrap(System.IO.Path.GetFileNameWithoutExtension(System.Reflection.Assembly.GetAssembly(GetType(ScriptEvaluadorConfig)).Location), InfoRequestTypeName)
-        blnResult = ObjEval.ValidarFormula(myCode, ProcessServer.ExecuteTask(Of Object, String)(AddressOf GetPathFileError, Nothing, services), InfoRequest.IDFormulaValidar)
         Try
-            If Not mobjAppDomain Is Nothing Then System.AppDomain.Unload(mobjAppDomain)
-        Catch ex As Exception
+            ObjEval = mobjAppDomain.CreateInstanceAndUnwrap(System.IO.Path.GetFileNameWithoutExtension(System.Reflection.Assembly.GetAssembly(GetType(ScriptEvaluadorConfig)).Location), InfoRequestTypeName)
+            blnResult = ObjEval.ValidarFormula(myCode, ProcessServer.ExecuteTask(Of Object, String)(AddressOf GetPathFileError, Nothing, services), InfoRequest.IDFormulaValidar)
+        Finally
+            Try
+                If Not mobjAppDomain Is Nothing Then System.AppDomain.Unload(mobjAppDomain)
+            Catch ex As Exception
+            End Try
         End Try
-        blnResult = True
 
         Return blnResult
 
