@@ -140,20 +140,22 @@ Friend Module General
       'bajas
     ElseIf dr.RowState = DataRowState.Deleted Or dr.RowState = DataRowState.Unchanged Then
       incremento = -1
-      lastOrden = Nz(dr(ordenOn), 0)
+      lastOrden = Nz(dr(ordenOn, DataRowVersion.Original), 0)
 
     End If
 
     Dim oDv As DataView
     Dim drv As DataRowView
     Dim hayCambios As Boolean
+    Dim valorOrden As Object = DBNull.Value
+    If dr.RowState <> DataRowState.Deleted Then valorOrden = dr(ordenOn)
     ' dtOrden must have at least one row. Nothing is shifted when dr's position is above that of
     ' its first row. A cleared order falls back to the previous number.
-    If Nz(dr(ordenOn), lastOrden) <= Nz(dtOrden.Rows(0)(ordenOn), 0) Then
+    If Nz(valorOrden, lastOrden) <= Nz(dtOrden.Rows(0)(ordenOn), 0) Then
       oDv = New DataView(dtOrden)
-      oDv.RowFilter = ordenOn & " = " & Nz(dr(ordenOn), lastOrden)
+      oDv.RowFilter = ordenOn & " = " & Nz(valorOrden, lastOrden)
       If oDv.Count > 0 Or incremento < 0 Then
-        oDv.RowFilter = ordenOn & " >= " & Nz(dr(ordenOn), lastOrden)
+        oDv.RowFilter = ordenOn & " >= " & Nz(valorOrden, lastOrden)
         For Each drv In oDv
           drv(ordenOn) = drv(ordenOn) + (1 * incremento)
           hayCambios = True
