@@ -36,7 +36,7 @@ Public Class ScriptEvaluadorConfig
             objCompilerParams.TreatWarningsAsErrors = False
             objCompilerParams.GenerateInMemory = True
             objCompilerParams.IncludeDebugInformation = False
-            objCompilerParams.CompilerOptions = String.Format("/libpath:{0};{1}", AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.BaseDirectory & "Bin") & " /nowarn "
+            objCompilerParams.CompilerOptions = String.Format("/libpath:""{0};{1}""", AppDomain.CurrentDomain.BaseDirectory, AppDomain.CurrentDomain.BaseDirectory & "Bin") & " /nowarn "
             cr = objModule.CompileAssemblyFromSource(objCompilerParams, Code)
 
             If cr.Errors.Count > 0 Then
@@ -47,8 +47,8 @@ Public Class ScriptEvaluadorConfig
                 Dim strLines As String = String.Empty
                 Dim intLine As Integer = cr.Errors(cr.Errors.Count - 1).Line
                 Dim Lines() As String = Split(Code, vbLf)
-                For i As Integer = intLine To intLine - 50 Step -1
-                    If i > 0 Then
+                For i As Integer = intLine - 1 To intLine - 51 Step -1
+                    If i >= 0 AndAlso i < Lines.Length Then
                         Dim strEval As String = "PRIVATE FUNCTION "
                         strLines = Lines(i) & vbNewLine & strLines
                         Dim intPos As Integer = UCase(Lines(i) & String.Empty).IndexOf(strEval)
