@@ -203,7 +203,7 @@ Partial Public Class cfgEvaluadorCabecera
                 Dim dv As New DataView(dtRutaVed, Nothing, Nothing, DataViewRowState.CurrentRows)
                 For Each dr As DataRowView In dv
                     Introducir = True
-                    If Length(dr.Row("FormulaCondicion")) > 0 Then
+                    If Length(dr.Row("FormulaCondicion")) > 0 AndAlso Not dataEval.Condiciones Is Nothing Then
                         FilEvalRut.Clear()
                         FilEvalRut.Add(New StringFilterItem("IDComponente", dr.Row("IDArticulo")))
                         FilEvalRut.Add(New StringFilterItem("IDOperacion", dr.Row("IDOperacion")))
