@@ -232,7 +232,7 @@ Partial Public Class cfgEvaluadorCabecera
     For Each drv As DataRowView In dvCarac
 
       Select Case CType(drv.Row("TipoValor"), Cfg_TipoValorCaracteristica)
-        Case Cfg_TipoValorCaracteristica.Cualitativa
+        Case Cfg_TipoValorCaracteristica.Continua
           ' Buscamos si hay precio
 
           f.Clear()
@@ -240,7 +240,7 @@ Partial Public Class cfgEvaluadorCabecera
           f.Add(New StringFilterItem("IDArticulo", data.IDArticulo))
           f.Add(New StringFilterItem("IDCaracteristica", drv.Row("IDCaracteristica")))
 
-          ' Qualitative characteristics are priced from the continuous range table. Every range
+          ' Continuous characteristics are priced from the continuous range table. Every range
           ' containing the value adds its price, so overlapping ranges add up.
           Dim dt As DataTable = query.Filter(f, Nothing, Nothing)
 
