@@ -156,6 +156,7 @@ Partial Public Class cfgEvaluadorCabecera
 
                         'Operacion Externa
                     Case 1
+                        Costes.CosteTasaOpExternaA = 0
                         cce = New DataCalcularCosteTasas(drv.Row, Costes)
                         'Calculamos los costes de las operaciones externas
                         ProcessServer.ExecuteTask(Of DataCalcularCosteTasas)(AddressOf CalcularCosteOperacionExterna, cce, services)
