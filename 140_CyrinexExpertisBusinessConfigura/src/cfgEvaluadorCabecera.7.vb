@@ -142,7 +142,7 @@ Partial Public Class cfgEvaluadorCabecera
                             oArt.ApplyBusinessRule("PrecioBaseConfigurado", precioDescompComp, dvArtNew(0).Row, Nothing)
 
                             ' Creacion de Tarifas
-                            Dim dataPT As New DataPrecioTarifa(data.infoResult.IDArticuloConfigurado, Today, precioDescompComp, infoResultCC.TarifaArticulo)
+                            Dim dataPT As New DataPrecioTarifa(infoResultCC.IDArticuloConfigurado, Today, precioDescompComp, infoResultCC.TarifaArticulo)
                             ProcessServer.ExecuteTask(Of DataPrecioTarifa)(AddressOf PrecioTarifa, dataPT, services)
 
                             ' Crear/Actualizar Coste Estandar
