@@ -409,7 +409,6 @@ Partial Public Class cfgEvaluadorCabecera
             Next
         End If
 
-        data.dtAcciones = resultEvaluacion.Acciones
         If Not resultEvaluacion.Acciones Is Nothing Then
             data.dtAcciones.Rows.Clear()
             For Each drAccion As DataRow In resultEvaluacion.Acciones.Rows
