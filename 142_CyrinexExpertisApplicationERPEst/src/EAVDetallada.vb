@@ -15,6 +15,7 @@ Partial Public Class EAVDetallada
 
         Me.LoadEnum()
         Me.LoadGridActions()
+        Me.LoadMonedasInternas()
         ' Defaults are set after the data sources are loaded and before LoadParams, because
         ' LoadParams may run the query at once and the query reads these defaults.
         Me.InitFilterCriteria()
