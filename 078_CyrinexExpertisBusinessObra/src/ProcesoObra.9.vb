@@ -20,7 +20,7 @@ Partial Public Class ProcesoObra
                     ' An added line counts as a change only when it carries a non-zero actual
                     ' amount.
                     blnCambios = CBool(Nz(dr("ImpRealCentroA"), 0) <> 0)
-                ElseIf dr.RowState = DataRowState.Modified AndAlso dr("ImpRealCentroA") <> Nz(dr("ImpRealCentroA", DataRowVersion.Original), 0) Then
+                ElseIf dr.RowState = DataRowState.Modified AndAlso (dr("ImpRealCentroA") <> Nz(dr("ImpRealCentroA", DataRowVersion.Original), 0) OrElse Nz(dr("IDTrabajo"), 0) <> Nz(dr("IDTrabajo", DataRowVersion.Original), 0)) Then
                     blnCambios = True
                 End If
                 If blnCambios Then
