@@ -144,7 +144,7 @@ Partial Public Class ProcesoObra
                     If Nz(drTrabajo("ImpPrevQTrabajoA"), 0) <> 0 Or Nz(drTrabajo("ImpPrevQTrabajoVentaA"), 0) <> 0 Then blnActualizarImportes = True
                 ElseIf drTrabajo.RowState = DataRowState.Modified Then
                     If Nz(drTrabajo("ImpPrevQTrabajoA"), Nothing) <> Nz(drTrabajo("ImpPrevQTrabajoA", DataRowVersion.Original), Nothing) Or
-                        Nz(drTrabajo("ImpPrevQTrabajoVentaA"), Nothing) <> drTrabajo("ImpPrevQTrabajoVentaA", DataRowVersion.Original) Then
+                        Nz(drTrabajo("ImpPrevQTrabajoVentaA"), Nothing) <> Nz(drTrabajo("ImpPrevQTrabajoVentaA", DataRowVersion.Original), Nothing) Then
                         blnActualizarImportes = True
                     End If
                     ' A change of line type alone is enough to recalculate, even with equal
@@ -196,10 +196,10 @@ Partial Public Class ProcesoObra
                         ' A change in QPrev also recalculates, since quantity drives the
                         ' material amounts.
                         If Nz(drMateriales("ImpPrevMatA"), Nothing) <> Nz(drMateriales("ImpPrevMatA", DataRowVersion.Original), Nothing) Or
-                            Nz(drMateriales("ImpPrevMatVentaA"), Nothing) <> drMateriales("ImpPrevMatVentaA", DataRowVersion.Original) Or
-                            Nz(drMateriales("ImpRealMatA"), Nothing) <> drMateriales("ImpRealMatA", DataRowVersion.Original) Or
-                            Nz(drMateriales("ImpFactMatA"), Nothing) <> drMateriales("ImpFactMatA", DataRowVersion.Original) Or
-                            Nz(drMateriales("QPrev"), Nothing) <> drMateriales("QPrev", DataRowVersion.Original) Then
+                            Nz(drMateriales("ImpPrevMatVentaA"), Nothing) <> Nz(drMateriales("ImpPrevMatVentaA", DataRowVersion.Original), Nothing) Or
+                            Nz(drMateriales("ImpRealMatA"), Nothing) <> Nz(drMateriales("ImpRealMatA", DataRowVersion.Original), Nothing) Or
+                            Nz(drMateriales("ImpFactMatA"), Nothing) <> Nz(drMateriales("ImpFactMatA", DataRowVersion.Original), Nothing) Or
+                            Nz(drMateriales("QPrev"), Nothing) <> Nz(drMateriales("QPrev", DataRowVersion.Original), Nothing) Then
                             blnActualizarImportes = True
                         End If
 
