@@ -180,4 +180,32 @@
         StringAssert.Contains("más del 100%", Mensaje(Assert.Catch(Of Exception)(Sub() bo.ApplyBusinessRule("Porcentaje", 30, linea))), "80 imputed already")
     End Sub
 
+    ''' <summary>Deletes the project's only line in its document and runs the save's check of its lines, as a save does; the jobs noted for recalculation.</summary>
+    Private Function Borrar(ByVal obra As Integer, ByVal tabla As Func(Of DocumentoObra, DataTable), ByVal comprobar As BusinessProcesses.Task(Of DocumentoObra)) As DataTable
+        Return EnLlamada(Function(s)
+                             Dim doc As New DocumentoObra(obra)
+                             tabla(doc).Rows(0).Delete()
+                             ProcessServer.ExecuteTask(Of DocumentoObra)(comprobar, doc, s)
+                             Return doc.dtRecalcularImportes
+                         End Function)
+    End Function
+
+    <Test()> Public Sub BorrarUnaLineaDeManoDeObraAnotaSuTrabajo()
+        Dim obra As Integer = Datos.Obra()
+        Dim t As Integer = Trabajo(obra, 1)
+        LineaMOD(obra, t, 50, 60)
+        Dim dt As DataTable = Borrar(obra, Function(d) d.dtMod, AddressOf ProcesoObra.ComprobarActualizacionesMOD)
+        Assert.AreEqual(1, dt.Select("IDTrabajo = " & t & " AND MOD = True").Length, "the deleted line's job is recalculated")
+    End Sub
+
+    <Test()> Public Sub BorrarUnaLineaDeVariosAnotaSuTrabajo()
+        Dim obra As Integer = Datos.Obra()
+        Dim t As Integer = Trabajo(obra, 1)
+        Fila(New ObraVarios(), "IDLineaVarios", NuevoID(), "IDObra", obra, "IDTrabajo", t, "DescVarios", "Varios", _
+             "ImpPrevVariosA", 30, "ImpPrevVariosVentaA", 40, "Facturable", True, "Estado", 0)
+        Dim dt As DataTable = Borrar(obra, Function(d) d.dtVarios, AddressOf ProcesoObra.ComprobarActualizacionesVarios)
+        Assert.IsNotNull(dt, "a deleted line with amounts notes its job")
+        Assert.AreEqual(1, dt.Select("IDTrabajo = " & t & " AND Varios = True").Length, "the deleted line's job is recalculated")
+    End Sub
+
 End Class
