@@ -146,4 +146,43 @@
         End Try
     End Sub
 
+    <Test()> Public Sub AgruparPorDiasSeparaLasNecesidadesPasadasDeDistintoPeriodo()
+        Dim usuario As Guid = Cyrinex.Expertis.Engine.UI.ExpertisApp.Token.UserID
+        Dim f As New Filter
+        f.Add(New GuidFilterItem("IDUsuario", usuario))
+        f.Add(New StringFilterItem("IDArticulo", "P048-ART"))
+        Dim param As New Cyrinex.Expertis.Business.Planificacion.ParamPlanifCompras
+        Dim dias As Object = param.SelOnPrimaryKey(usuario).Rows(0)("DiasAgrupacion")
+        Dim nec As New Cyrinex.Expertis.Business.Planificacion.NecesidadesCompra
+        Dim dt As DataTable = nec.Filter(f)
+        If dt.Rows.Count > 0 Then nec.Delete(dt)
+        dt = nec.AddNew()
+        ' Needs of 20 days and 1 day ago: with 15 days a group, the first group ends 16 days ago.
+        For Each d As Integer In New Integer() {-20, -1}
+            Dim n As DataRow = dt.NewRow()
+            For Each kv In New Dictionary(Of String, Object) From {{"IDUsuario", usuario}, {"Origen", 3}, {"IDArticulo", "P048-ART"}, _
+                {"IDArticuloInicial", "P048-ART"}, {"IDProveedor", "P048PROV"}, {"Cantidad", 10}, {"CantidadNeta", 10}, {"Necesidad", 10}, _
+                {"StockInicial", 0}, {"FechaNecesidad", Date.Today.AddDays(d)}, {"Plazo", 5}}
+                n(kv.Key) = kv.Value
+            Next
+            dt.Rows.Add(n)
+        Next
+        nec.Update(dt)
+        Try
+            Dim data As New Cyrinex.Expertis.Business.Planificacion.PlanificacionCompras.DataAgrupNecCompras
+            data.Dias = 15
+            data.FilNec = New Filter
+            data.FilNec.Add(New StringFilterItem("IDArticulo", "P048-ART"))
+            Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.Planificacion.PlanificacionCompras.DataAgrupNecCompras)( _
+                AddressOf Cyrinex.Expertis.Business.Planificacion.PlanificacionCompras.AgruparNecesidadesCompras, data)
+            Dim grupos As DataTable = New Cyrinex.Expertis.Business.Planificacion.NecesidadesCompraAgrup().Filter(f)
+            Assert.AreEqual(2, grupos.Rows.Count, "one group per 15-day period")
+        Finally
+            Dim dtp As DataTable = param.SelOnPrimaryKey(usuario)
+            dtp.Rows(0)("DiasAgrupacion") = dias
+            param.Update(dtp)
+            PlanDelArticulo()
+        End Try
+    End Sub
+
 End Class
