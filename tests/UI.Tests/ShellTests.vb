@@ -65,4 +65,16 @@
         Assert.AreEqual(0, mShell.MdiChildren.Length)
     End Sub
 
+    <Test()> Public Sub UnElementoDeUnaEmpresaQueNoEsDelUsuarioNoSeAbreYSeSigueEnLaSuya()
+        Dim actual As Guid = ExpertisApp.Token.DataBase.DataBaseID
+        ' An item file saved in another company's database, opened from Main (as a double-click on it does).
+        Main.OpenItem(New ExpertisItem With {.DatabaseID = Guid.NewGuid(), .ProgramID = ProgramaSembrado})
+        Application.DoEvents()
+
+        Assert.AreEqual(actual, ExpertisApp.Token.DataBase.DataBaseID)
+        Dim empresas As Janus.Windows.UI.CommandBars.UICommand = mShell.UiCommandManager1.Commands("mnuFile").Commands("mnuEnterprise")
+        Assert.IsTrue(empresas.Commands(actual.ToString()).IsChecked)
+        Assert.AreEqual(0, mShell.MdiChildren.Length)
+    End Sub
+
 End Class
