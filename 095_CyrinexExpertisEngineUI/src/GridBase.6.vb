@@ -188,7 +188,7 @@ Partial Public Class GridBase
                     If Not ce.Cancel Then
                         rg.IsChecked = True
                         row2.Item("Expertis.CheckValue") = True
-                        For Each cf As CheckField In Me.CheckFields
+                        For Each cf As CheckField In If(Me.CheckFields, New CheckFields)
                             ' Each check field with a LinkField takes that column's value.
                             ' Fields without one keep what the row already holds.
                             If cf.LinkField <> String.Empty Then row2.Item(cf.ColumnName) = row2.Item(cf.LinkField)
@@ -365,7 +365,7 @@ Partial Public Class GridBase
                             If Not ce.Cancel Then
                                 rg.IsChecked = False
                                 row2.Item("Expertis.CheckValue") = False
-                                For Each cf As CheckField In Me.CheckFields
+                                For Each cf As CheckField In If(Me.CheckFields, New CheckFields)
                                     ' Numeric check fields reset to 0 and DateTime ones to
                                     ' DBNull. Fields of any other type keep their value.
                                     Select Case cf.ColumnType
