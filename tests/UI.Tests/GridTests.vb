@@ -270,6 +270,22 @@
         Assert.AreEqual(3, otra.Rows.Count)
     End Sub
 
+    <Test()> Public Sub AlDesmarcarTodasSigueMarcadaLaQueUnManejadorNoDejaDesmarcar()
+        grid.UseCheck = True
+        grid.KeyField = "IDLinea"
+        grid.AddCheckColumnToDataSource(data, Nothing)
+        Mostrar()
+        ' the grid shows its own rows, not only the checked ones (its menu option unticked)
+        DirectCast(GetType(GridBase).GetProperty("ShowAllCheckedItems", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(grid, Nothing), Janus.Windows.UI.CommandBars.UICommand).Checked = Janus.Windows.UI.InheritableBoolean.False
+        grid.CheckAllRecords()
+        AddHandler grid.CheckingRecord, Sub(s, e) e.Cancel = (CInt(GetDataRowOf(e.Row)("IDLinea")) = 2)
+
+        grid.UnCheckAllRecords()
+        Assert.AreEqual(New Integer() {2}, Marcadas(data))
+        Assert.IsTrue(grid.GetRow(1).IsChecked)
+        Assert.AreEqual(New Object() {2}, (From r As DataRow In grid.CheckedRecords.Rows Select r("IDLinea")).ToArray(), "the row still ticked is still among the checked records")
+    End Sub
+
     ''' <summary>IDs of the rows whose check value is set (an empty value is unchecked).</summary>
     Private Shared Function Marcadas(ByVal table As DataTable) As Integer()
         Return (From r As DataRow In table.Rows Where Not r.IsNull("Expertis.CheckValue") AndAlso CBool(r("Expertis.CheckValue")) Select CInt(r("IDLinea"))).ToArray()
