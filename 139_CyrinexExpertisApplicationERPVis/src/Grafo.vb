@@ -97,11 +97,14 @@ Public Class Grafo
                 pn.Width = 0.1F
             Else
                 pn.Color = shapeColor
+                pn.Width = 2
             End If
             grf.DrawPath(pn, s.GraphicsPath)
 
             If Not shapeColor.Equals(Color.Empty) Then
-                grf.FillPath(New SolidBrush(shapeColor), s.GraphicsPath)
+                Using fill As New SolidBrush(shapeColor)
+                    grf.FillPath(fill, s.GraphicsPath)
+                End Using
             End If
 
             If s.Locked Then
@@ -114,6 +117,9 @@ Public Class Grafo
                 grf.DrawString(s.GetVariableText(), fnt, sb, bounds.X, bounds.Y + AuxScaleY)
             End If
         Next
+
+        pn.Dispose()
+        sb.Dispose()
     End Sub
 
 End Class
