@@ -559,32 +559,37 @@ Public Class FrmMain
 #End Region
 
     ''' <summary>
-    ''' The base result is discarded and no value is returned, so the function yields False for
-    ''' every key.
+    ''' The base result is returned, and a function key acted on here counts as processed.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        MyBase.ProcessDialogKey(keyData)
+        Dim Handled As Boolean = MyBase.ProcessDialogKey(keyData)
 
         Select Case keyData
             Case Windows.Forms.Keys.F12 ' Salir
                 Me.Close()
+                Handled = True
 
             Case Windows.Forms.Keys.F3 ' Buscar Artículo
                 Me.BtnSearchArticulo.PerformClick()
+                Handled = True
 
             Case Windows.Forms.Keys.F4 ' Buscar Almacén
                 Me.BtnSearchAlmacen.PerformClick()
+                Handled = True
 
             Case Windows.Forms.Keys.F9 ' Aceptar
                 If Me.BtnAceptar.Visible Then
                     Me.BtnAceptar.PerformClick()
+                    Handled = True
                 End If
 
             Case Windows.Forms.Keys.F10 ' Cancelar
                 If Me.BtnCancelar.Visible Then
                     Me.BtnCancelar.PerformClick()
+                    Handled = True
                 End If
         End Select
+        Return Handled
     End Function
 
     Private Sub BtnSearchArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSearchArticulo.Click
