@@ -14,15 +14,13 @@ Public Class MntoConsultaPC
     Private Sub MntoConsultaPC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.LoadEnums()
         Me.LoadGridActions()
-        ' This runs before LoadInitFilterCriteria and the pending default above, so a query
-        ' LoadParams starts at once is built without the delivery-date and pending-quantity
-        ' defaults.
-        Me.LoadParams()
         Me.LoadInitFilterCriteria()
         ' Unlike the served-quantity box, the pending box does not stay empty: searches default to
         ' lines with pending quantity strictly above zero, and FilterCleared restores the same
         ' default.
         txtQPendiente.Value = 0
+        ' This runs after the defaults, so a query LoadParams starts at once is built with them.
+        Me.LoadParams()
     End Sub
 
 #Region " Enums Data Source, etc. "
