@@ -140,4 +140,25 @@
         End Try
     End Sub
 
+    ' An area left transparent (colour 0) is outlined thin; an area painted after it keeps its outline 2
+    ' wide, so the outline reaches the pixel outside its edge (issue 93).
+    <Test()> Public Sub UnAreaTransparenteNoAdelgazaElContornoDeLasSiguientes()
+        Dim grf As New Cyrinex.Expertis.Application.ERP.VisorInmuebles.Grafo
+        For Each r As System.Drawing.Rectangle In {New System.Drawing.Rectangle(10, 10, 40, 40), New System.Drawing.Rectangle(100, 10, 40, 40)}
+            Dim sh As New Cyrinex.Expertis.Application.ERP.VisorInmuebles.Shape(New System.Drawing.Drawing2D.GraphicsPath)
+            sh.GraphicsPath.AddRectangle(r)
+            sh.Text = String.Empty
+            grf.Shapes.Add(sh)
+        Next
+        grf.Shapes(0).BackColor = System.Drawing.Color.Empty.ToArgb()
+        grf.Shapes(1).BackColor = System.Drawing.Color.Red.ToArgb()
+        Using bmp As New System.Drawing.Bitmap(200, 100)
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
+                g.Clear(System.Drawing.Color.White)
+                grf.Paint(g)
+            End Using
+            Assert.AreEqual(System.Drawing.Color.Red.ToArgb(), bmp.GetPixel(99, 30).ToArgb())
+        End Using
+    End Sub
+
 End Class
