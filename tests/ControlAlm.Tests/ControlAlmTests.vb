@@ -180,6 +180,30 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A bar code of no item, read after an item was loaded, says so and clears that item, so no count
+    ''' can go to it (issue 93).
+    ''' </summary>
+    <Test()> Public Sub UnCodigoDeBarrasDesconocidoLimpiaElArticuloAnterior()
+        Escribir(TxtCodigoBarras, "8412345000011")
+        Assert.AreEqual("C122-TORN", TxtArticulo.Text)
+        Dim textos As List(Of String) = Responder(Sub() Escribir(TxtCodigoBarras, "8412345999999"), DialogResult.OK)
+        Assert.AreEqual(New String() {"No se ha encontrado el Artículo."}, textos.ToArray())
+        Assert.AreEqual(String.Empty, TxtArticulo.Text)
+        Assert.AreEqual(String.Empty, ULblDescArticulo.Text)
+        Assert.AreEqual(String.Empty, TxtRefProveedor.Text)
+        Assert.AreEqual(String.Empty, TxtAlmacen.Text)
+    End Sub
+
+    ''' <summary>An item code typed after a bar code was read is the item looked up, not the bar code's (issue 93).</summary>
+    <Test()> Public Sub UnArticuloTecleadoTrasElCodigoDeBarrasEsElQueSeBusca()
+        Escribir(TxtCodigoBarras, "8412345000011")
+        Escribir(TxtArticulo, "C122-LOTE")
+        Assert.AreEqual("C122-LOTE", TxtArticulo.Text)
+        Assert.AreEqual("Pintura por lotes", ULblDescArticulo.Text)
+        Assert.AreEqual("FN-PINT-04", TxtRefProveedor.Text)
+    End Sub
+
 #Region " Helpers "
 
     ''' <summary>A Friend field of the terminal (its designer's controls).</summary>
