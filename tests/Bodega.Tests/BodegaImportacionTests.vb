@@ -76,6 +76,28 @@
     End Sub
 
     ''' <summary>
+    ''' Checked again once the duplicated row is put right, the row it duplicated is not compared with
+    ''' the code the later row had in the previous check (issue 93).
+    ''' </summary>
+    <Test()> Public Sub ChequearTrasCorregirUnDuplicadoNoMarcaLaFilaAnterior()
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("BDGIMPORTART"), CIMnto)
+        Try
+            Leidos(form, New String() {"V136", "TIN136", "2024", "M136"}, New String() {"V136", "TIN136", "2024", "M136"})
+            Pantallas.Accion(form, "Chequear datos", Function(f, t) DialogResult.OK)
+            Dim dt As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Assert.AreEqual("", dt.Rows(0)("Error"))
+            Assert.AreEqual("El Código está duplicado", dt.Rows(1)("Error"))
+            dt.Rows(1)("IDAnada") = "2025"
+            Pantallas.Accion(form, "Chequear datos", Function(f, t) DialogResult.OK)
+            Assert.AreEqual("", dt.Rows(0)("Error"))
+            Assert.AreEqual("", dt.Rows(1)("Error"))
+            Assert.AreEqual(Janus.Windows.UI.InheritableBoolean.True, Guardar(form).Enabled)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A scheme's counter part shows the counter's next number while checking and takes it for good
     ''' when asked to; a part without value leaves "?" in the code.
     ''' </summary>
