@@ -25,6 +25,22 @@
         End Try
     End Sub
 
+    ' Opened for an item (as the item's screen opens it), the query it runs at once keeps the default
+    ' filters: the attended line stays out (issue 93).
+    <Test()> Public Sub ConsultaPVAbiertaParaUnArticuloDejaFueraLasAtendidas()
+        Dim params As New Hashtable
+        params("IDArticulo") = "CPV123-ART"
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = Nothing
+        Pantallas.SinMensajes(Sub() form = DirectCast(Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm("CPV", Nothing, params), Cyrinex.Expertis.Engine.UI.CIMnto))
+        Try
+            Dim lineas As List(Of String) = Pantallas.Columna(form.Grid, "IDLineaPedido")
+            CollectionAssert.Contains(lineas, "991231")
+            CollectionAssert.DoesNotContain(lineas, "991232", "a line attended is left out by default")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub ConsultaPCMuestraLaLineaPendienteDelPedidoDeCompra()
         Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CPC"), Cyrinex.Expertis.Engine.UI.CIMnto)
         Try
