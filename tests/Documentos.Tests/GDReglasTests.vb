@@ -105,4 +105,72 @@
         CollectionAssert.IsSubsetOf(New String() {"IDSeccion", "DescSeccion"}, campos)
     End Sub
 
+    ''' <summary>
+    ''' Linking document 1 to two sections at once gives one link a section, each holding its own
+    ''' section in its first field.
+    ''' </summary>
+    <Test()> Public Sub VincularConDosSeccionesGuardaCadaSeccionEnSuEnlace()
+        Dim docs As New DataTable
+        docs.Columns.Add("IDDocumento", GetType(Integer))
+        docs.Rows.Add(1)
+        Dim pk As New DataTable
+        pk.Columns.Add("IDSeccion")
+        pk.Rows.Add("PRD93")
+        pk.Rows.Add("MNT93")
+        ExpertisApp.ExecuteTask(Of DcmMaestroDocumento.DataVinculaDoc)(AddressOf DcmMaestroDocumento.VinculaDocumentosConEntidad, New DcmMaestroDocumento.DataVinculaDoc(docs, pk, "Seccion"))
+        Dim bo As New DcmDocumentoEntidad
+        Dim f As New Filter
+        f.Add("IDDocumento", 1)
+        f.Add("Entidad", "Seccion")
+        f.Add(New NumberFilterItem("IDDocEntidad", FilterOperator.NotEqual, 1))
+        Dim dt As DataTable = bo.Filter(f)
+        Try
+            Assert.AreEqual(2, dt.Rows.Count)
+            For Each r As DataRow In dt.Rows
+                Assert.AreEqual("IDSeccion", r("Campo1"))
+            Next
+            CollectionAssert.AreEquivalent({"PRD93", "MNT93"}, (From r As DataRow In dt.Rows Select CStr(r("Valor1") & String.Empty)).ToArray())
+        Finally
+            bo.Delete(dt)
+        End Try
+    End Sub
+
+    ''' <summary>A new link between two documents is also saved the other way round, once.</summary>
+    <Test()> Public Sub UnEnlaceNuevoEntreDocumentosSeGuardaTambienAlReves()
+        Dim bo As New DcmDocumentoRelacion
+        Dim dt As DataTable = bo.AddNewForm()
+        dt.Rows(0)("IDDocumento") = 1
+        dt.Rows(0)("IDDocumento2") = 107093
+        Try
+            bo.Update(dt)
+            Dim f As New Filter
+            f.Add("IDDocumento", 107093)
+            f.Add("IDDocumento2", 1)
+            Assert.AreEqual(1, bo.Filter(f).Rows.Count)
+        Finally
+            bo.Delete(bo.Filter(New NumberFilterItem("IDDocumento", 107093)))
+            bo.Delete(bo.Filter(New NumberFilterItem("IDDocumento2", 107093)))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A new property of document type 1 given a place in the URL goes after the type's last one
+    ''' (Revisión, at 1).
+    ''' </summary>
+    <Test()> Public Sub UnaPropiedadNuevaConSitioEnLaURLVaTrasLaUltimaDelTipo()
+        Dim bo As New DcmPropiedad
+        Dim dt As DataTable = bo.AddNewForm()
+        dt.Rows(0)("IDPropiedad") = 10793
+        dt.Rows(0)("DescPropiedad") = "Autor"
+        dt.Rows(0)("IDTipoDocumento") = 1
+        dt.Rows(0)("URL") = 1
+        bo.Update(dt)
+        Dim nueva As DataTable = bo.SelOnPrimaryKey(10793)
+        Try
+            Assert.AreEqual(2, CInt(nueva.Rows(0)("URL")))
+        Finally
+            bo.Delete(nueva)
+        End Try
+    End Sub
+
 End Class
