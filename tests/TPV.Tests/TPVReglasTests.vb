@@ -135,6 +135,39 @@ Imports NegTPV = Cyrinex.Expertis.Business.TPV
         StringAssert.StartsWith("FS-", CStr(r("NAlbaran")))
     End Sub
 
+    ''' <summary>
+    ''' A voucher for a sale of a centre that names no voucher counter takes its code from the default
+    ''' counter of the vouchers (VL086, "V-").
+    ''' </summary>
+    <Test()> Public Sub UnValeDeUnCentroSinContadorDeValesTomaElContadorPredeterminado()
+        Dim cg As New CentroGestion
+        Dim centro As DataTable = cg.SelOnPrimaryKey("TPV086")
+        centro.Rows(0)("IDContadorVale") = DBNull.Value
+        cg.Update(centro)
+        Try
+            Dim id As Integer = Ventas.Nueva()
+            Dim v As New NegTPV.TPVVale
+            Dim dt As DataTable = v.AddNew()
+            Dim r As DataRow = dt.NewRow()
+            r("IDAlbaran") = id : r("Importe") = 10 : r("FechaCaducidad") = Date.Today.AddMonths(6) : r("Saldado") = False
+            dt.Rows.Add(r)
+            v.Update(dt)
+            StringAssert.StartsWith("V-", CStr(v.Filter(New NumberFilterItem("IDAlbaran", id)).Rows(0)("IDVale")))
+        Finally
+            centro = cg.SelOnPrimaryKey("TPV086")
+            centro.Rows(0)("IDContadorVale") = "VL086"
+            cg.Update(centro)
+        End Try
+    End Sub
+
+    ''' <summary>Creating receipts from no transfer requests creates none and says so.</summary>
+    <Test()> Public Sub CrearRecepcionesSinSolicitudesDevuelveUnResultadoVacio()
+        Dim data As New NegTPV.RecepcionTransferenciaCabecera.DataCrearAlbTrans(New DataTable, String.Empty)
+        Dim r As NegTPV.RecepcionTransferenciaUpdateData = New DataEngine().ExecuteTask(GetType(NegTPV.RecepcionTransferenciaCabecera), "CrearRecepcionTransferencia", data)
+        Assert.IsNotNull(r)
+        Assert.AreEqual(0, r.IDAlbaranTransferencia.Length)
+    End Sub
+
 End Class
 
 ''' <summary>Sales of the test shop (TPV086) made through their business objects.</summary>
