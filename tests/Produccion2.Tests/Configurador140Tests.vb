@@ -50,4 +50,36 @@ Partial Public Class ConfiguradorPantallasTests
         Assert.AreEqual(44.5, resultado.Precio, 0.0001)
     End Sub
 
+    ''' <summary>
+    ''' A second external operation of the shelving's route (varnishing) with no price of a main
+    ''' subcontractor adds nothing to the price of EV140-1: still 44.5.
+    ''' </summary>
+    <Test()> Public Sub UnaOperacionExternaSinPrecioNoSumaElPrecioDeLaAnterior()
+        Dim ruta As New Ruta
+        Dim op As DataTable = ruta.AddNew()
+        Dim r As DataRow = op.NewRow()
+        r("IDRutaOp") = 9670393 : r("IDArticulo") = "C140-EST" : r("IDRuta") = "R1" : r("Secuencia") = 20
+        r("TipoOperacion") = 1 : r("IDOperacion") = "C140BAR" : r("DescOperacion") = "Barnizado" : r("IDCentro") = "C140CEN"
+        op.Rows.Add(r)
+        ruta.Update(op)
+        Try
+            Dim engine As New DataEngine
+            Call engine.ExecuteTask(GetType(CfgEvaluadorCaracteristica), "GetCaracteristicas", New CfgEvaluadorCaracteristica.DataGetCaracteristicas(9670318, "C140-EST", "S1", "R1"))
+            Call engine.ExecuteTask(GetType(CfgEvaluadorCondicion), "GetCondicionesAcciones", New CfgEvaluadorCondicion.DataGetCondicionesAcciones(9670318, "C140-EST", "S1", "R1"))
+            Dim c As New CfgEvaluadorCaracteristica
+            Dim dt As DataTable = c.Filter(New NumberFilterItem("IDEvaluador", 9670318))
+            For Each row As DataRow In dt.Rows
+                row("Obligatoria") = True
+                row("Valor") = If(CStr(row("IDCaracteristica")) = "C140ALTO", "180", "30")
+            Next
+            c.Update(dt)
+            Dim resultado As InfoResultEvaluador = engine.ExecuteTask(GetType(cfgEvaluadorCabecera), "Evaluar", New DataEvaluacion(9670318, True))
+            Assert.IsTrue(resultado.EvaluacionCorrecta, resultado.MensajeError)
+            Assert.AreEqual(44.5, resultado.Precio, 0.0001)
+        Finally
+            op = ruta.SelOnPrimaryKey(9670393)
+            ruta.Delete(op)
+        End Try
+    End Sub
+
 End Class
