@@ -948,18 +948,14 @@ Public Class SII_SuministroFacturasRecibidas
 
                     Dim ClaveREAYOT As DataGetClavesRegimenEspecial = New DataGetClavesRegimenEspecial(IDFactura, CBool(Nz(row!Importacion, False)), CBool(Nz(row!DUARecibido, False)), CInt(Nz(row!ClaveOperacion, -1)))
                     Dim ClaveREAYOTCompras As DataGetClavesRegimenEspecialResult = ProcessServer.ExecuteTask(Of DataGetClavesRegimenEspecial, DataGetClavesRegimenEspecialResult)(AddressOf GetClavesRegimenEspecial, ClaveREAYOT, services)
-                    ' When the main key comes back it is the only one stored, and any additional
-                    ' keys returned with it are dropped. Otherwise only the first non-empty
-                    ' additional key is stored.
+                    ' The main key and each additional key returned with it are stored.
                     If Length(row!IDClaveRegimenEspecial) = 0 AndAlso Length(ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendencia) > 0 Then
                         row!IDClaveRegimenEspecial = ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendencia
-                    Else
-                        If Length(ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional1) > 0 Then
-                            row!IDClaveRegimenEspecial1 = ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional1
-                        Else
-                            If Length(ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional2) > 0 Then row!IDClaveRegimenEspecial2 = ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional2
-                        End If
                     End If
+                    If Length(ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional1) > 0 Then
+                        row!IDClaveRegimenEspecial1 = ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional1
+                    End If
+                    If Length(ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional2) > 0 Then row!IDClaveRegimenEspecial2 = ClaveREAYOTCompras.ClaveRegimenEspecialOTrascendenciaAdicional2
                 End If
 
                 ' The invoice type is worked out after the special-regime key, because tf.REAGYP
