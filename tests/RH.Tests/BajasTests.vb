@@ -145,4 +145,15 @@
         Assert.AreEqual(30, dt.Select("IDOperario = '" & abierta & "'")(0)("NumDiasMes"), "still open: the whole past month")
     End Sub
 
+    <Test()> Public Sub UnaITCerradaNoSeReabreSiElTrabajadorTieneOtraAbierta()
+        Dim op As String = Trabajador()
+        Contrato(op, #1/8/2024#)
+        Dim primera As Integer = Baja(op, #2/1/2024#)
+        Modificar(New RHOperarioIT(), primera, "FechaFinIT", #2/10/2024#, "IDTipoParte", "ALTA", "Abierta", False, "AltaIT", True)
+        Baja(op, #4/2/2024#)
+        Dim ex As Exception = Assert.Catch(Of Exception)(Sub() Modificar(New RHOperarioIT(), primera, "Abierta", True))
+        StringAssert.Contains("El Operario ya tiene una IT abierta.", Mensaje(ex))
+        Assert.IsFalse(CBool(New RHOperarioIT().SelOnPrimaryKey(primera).Rows(0)("Abierta")))
+    End Sub
+
 End Class

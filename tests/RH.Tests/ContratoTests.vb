@@ -180,4 +180,32 @@
         Assert.AreEqual(4, fila(sale)("AñosAntiguedad"))
     End Sub
 
+    <Test()> Public Sub ElCuadroTripartitoCuentaAlTrabajadorEnCadaEmpresaDondeTieneContrato()
+        Dim prefijo As String = NuevoCodigo("EM", 6)
+        Dim primera As String = prefijo & "A", segunda As String = prefijo & "B"
+        Insertar(New RHEmpresa(), "IDEmpresa", primera, "DescEmpresa", "Empresa " & primera)
+        Insertar(New RHEmpresa(), "IDEmpresa", segunda, "DescEmpresa", "Empresa " & segunda)
+        Dim op As String = Trabajador()
+        Contrato(op, #1/8/2024#, "IDEmpresa", primera)
+        Contrato(op, #3/1/2024#, "IDEmpresa", segunda)
+
+        Dim dt As DataTable = Tarea(Of RHOperarioContrato.dataCuadroTripatito, DataTable)(AddressOf RHOperarioContrato.GetCuadroTripatito, _
+                                                                                          New RHOperarioContrato.dataCuadroTripatito(String.Empty, 2024, 3))
+        Assert.AreEqual(1, dt.Select("IDEmpresa = '" & primera & "'")(0)("NumOperarios"))
+        Assert.AreEqual(1, dt.Select("IDEmpresa = '" & segunda & "'")(0)("NumOperarios"), "the next company counts the same employee too")
+    End Sub
+
+    <Test()> Public Sub ElRangoDeEdadTomaLosAñosCumplidosAlPrimeroDelMes()
+        Dim emp As String = NuevoCodigo("EM", 6)
+        Insertar(New RHEmpresa(), "IDEmpresa", emp, "DescEmpresa", "Empresa " & emp)
+        Dim op As String = Trabajador(enumSexo.Mujer, #12/15/1999#)
+        Contrato(op, #1/8/2024#, "IDEmpresa", emp)
+
+        Tarea(Of RHEmpresaRangoEdad.datainfoContratosRangoEdad)(AddressOf RHEmpresaRangoEdad.ContratosRangoEdad, _
+                                                               New RHEmpresaRangoEdad.datainfoContratosRangoEdad(emp, 2025, 1))
+        Dim dt As DataTable = New RHEmpresaRangoEdad().Filter(New StringFilterItem("IDEmpresa", emp))
+        Assert.AreEqual(1, dt.Rows.Count)
+        Assert.AreEqual("R1", dt.Rows(0)("IdRangoEdad"), "25 on 1 January 2025, her birthday is in December")
+    End Sub
+
 End Class
