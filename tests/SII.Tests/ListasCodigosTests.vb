@@ -79,4 +79,12 @@
         Assert.AreEqual(FacturasEmitidas.EstadoRegistroType.AceptadoConErrores, leida.EstadoRegistro)
     End Sub
 
+    <Test()> Public Sub LaConsultaDeEmitidasPideElEstadoDeCuadreDeSuCodigo()
+        ' Code 1 of the list of match states (L23) is the agency's first state, "No contrastable".
+        Dim data As New DataConsultaSII("2019", "03", EstadoCuadreSpecified:=True, EstadoCuadre:="1")
+        Dim filtro As FacturasEmitidas.LRFiltroEmitidasType = ExpertisApp.ExecuteTask(Of DataConsultaSII, FacturasEmitidas.LRFiltroEmitidasType)(AddressOf SII_ConsultaFacturasEmitidas.GetFiltroConsultaFacturasEmitidas, data)
+        Assert.IsTrue(filtro.EstadoCuadreSpecified)
+        Assert.AreEqual(FacturasEmitidas.EstadoCuadreType.Item1, filtro.EstadoCuadre)
+    End Sub
+
 End Class
