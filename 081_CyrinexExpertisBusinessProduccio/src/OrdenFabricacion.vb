@@ -446,10 +446,18 @@ Public Class OrdenFabricacion
             End While
         Else
             Dia = Dia + data.Plazo
+            While Dia > Date.DaysInMonth(Ano, Mes)
+                Dia = Dia - Date.DaysInMonth(Ano, Mes)
+                Mes = Mes + 1
+                If Mes > 12 Then
+                    Mes = 1
+                    Ano = Ano + 1
+                End If
+            End While
         End If
 
-        ' Only one overflow step is handled here: 31 is taken off the day and the month moves
-        ' on by one. The loop below resolves days that do not exist in the target month.
+        ' Both directions roll over with each month's actual length, so the day is already
+        ' valid here: 25 February plus 5 gives 2 March.
         If Dia > 31 Then
             Dia = Dia - 31
             Mes = Mes + 1
@@ -460,8 +468,7 @@ Public Class OrdenFabricacion
         End If
 
         ' New Date throws for a day the month does not have, so the day is pushed forward
-        ' until the constructor accepts it. Example: 25 February plus 5 gives day 30, which is
-        ' rejected. Day 31 is rejected too. Day 32 wraps to 1 March.
+        ' until the constructor accepts it.
         Dim Comprobar As Boolean = False
         While Not Comprobar
             Try
