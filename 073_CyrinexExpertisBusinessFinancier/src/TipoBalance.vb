@@ -150,7 +150,7 @@ Public Class CentroCosteAnaliticaInfo
     End If
     ' Both an empty key and a key with no matching row end in the same error.
     If dt Is Nothing OrElse dt.Rows.Count = 0 Then
-      ApplicationService.GenerateError("El Centro de Coste Analítico | no existe.", Quoted(PrimaryKey(0)))
+      ApplicationService.GenerateError("El Centro de Coste Analítico | no existe.", Quoted(If(IsNothing(PrimaryKey) OrElse PrimaryKey.Length = 0, String.Empty, PrimaryKey(0))))
     Else
       Fill(dt.Rows(0))
     End If
