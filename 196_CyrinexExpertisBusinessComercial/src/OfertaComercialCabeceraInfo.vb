@@ -44,7 +44,7 @@ Public Class OfertaComercialCabeceraInfo
         End If
 
         If IsNothing(dt) OrElse dt.Rows.Count = 0 Then
-            ApplicationService.GenerateError("La Oferta Comercial | no existe.", Quoted(CStr(PrimaryKey(0))))
+            ApplicationService.GenerateError("La Oferta Comercial | no existe.", Quoted(If(IsNothing(PrimaryKey) OrElse PrimaryKey.Length = 0, String.Empty, CStr(PrimaryKey(0)))))
         Else
             ' Only the first returned row fills the fields.
             Fill(dt.Rows(0))
