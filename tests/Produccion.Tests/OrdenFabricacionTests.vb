@@ -201,4 +201,107 @@
         Assert.AreEqual(5, CDbl(New OrdenFabricacion().SelOnPrimaryKey(990450).Rows(0)("QFabricada")))
     End Sub
 
+    ''' <summary>
+    ''' Changing the route of an order whose materials are gone (ProcesoOF.LimpiarOperaciones) takes
+    ''' the old route's operation away before the new route's is made: only R2's operation is left.
+    ''' </summary>
+    <Test()> Public Sub CambiarLaRutaDeUnaOrdenSinMaterialesCambiaSusOperaciones()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim otro As String = Centro(30)
+        Insertar(New ArticuloRuta(), "IDArticulo", art, "IDRuta", "R2", "DescRuta", "Otra ruta", "Principal", False)
+        Insertar(New Ruta(), "IDRutaOp", NuevoID(), "IDArticulo", art, "IDRuta", "R2", "Secuencia", 10, "TipoOperacion", CInt(enumtrTipoOperacion.trOperacion), _
+                 "IDOperacion", Operacion(), "DescOperacion", "Otra operación", "IDCentro", otro, "TiempoEjecUnit", 6, _
+                 "UdTiempoEjec", CInt(enumstdUdTiempo.Minutos), "TiempoPrep", 0, "UdTiempoPrep", CInt(enumstdUdTiempo.Minutos), "ControlProduccion", True)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-8"))
+        Dim mat As New OrdenEstructura
+        mat.Delete(Materiales(orden("IDOrden")))
+
+        Dim bo As New OrdenFabricacion
+        Dim dt As DataTable = bo.SelOnPrimaryKey(orden("IDOrden"))
+        dt.Rows(0)("IDRuta") = "R2"
+        bo.Update(dt)
+
+        Dim ops As DataTable = Operaciones(orden("IDOrden"))
+        Assert.AreEqual(1, ops.Rows.Count)
+        Assert.AreEqual(otro, ops.Rows(0)("IDCentro"))
+    End Sub
+
+    ''' <summary>
+    ''' The materials to buy for checked orders that have none left (CISituacionFabrica's action,
+    ''' OrdenEstructura.CalculoNecesidades) are an empty table, which the requirements screen shows.
+    ''' </summary>
+    <Test()> Public Sub LasNecesidadesDeUnaOrdenSinMaterialesSonUnaTablaVacia()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-9"))
+        Dim mat As New OrdenEstructura
+        mat.Delete(Materiales(orden("IDOrden")))
+
+        Dim datos As New OrdenEstructura.DatosCalcNecesidades
+        datos.StrWhere = "IDOrden IN (" & orden("IDOrden") & ")"
+        datos.MaterialCompra = True
+        Dim dt As DataTable = CType(Tarea(GetType(OrdenEstructura), "CalculoNecesidades", datos), DataTable)
+        Assert.IsNotNull(dt)
+        Assert.AreEqual(0, dt.Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' An order's end date by its lead time (ProcesoOF.CalcularFecha, as grouped demand dates it) counts
+    ''' the days each month has: 25 February 2026 plus 5 is 2 March, and 3 March less 5 is 26 February.
+    ''' </summary>
+    <Test()> Public Sub ElPlazoQuePasaDeMesCuentaLosDiasDeCadaMes()
+        Dim datos As New ProcesoOF.DatosCalcularFecha
+        datos.IDArticulo = Componente(mAlmacen, 0, 1)
+        datos.IDAlmacen = mAlmacen
+        datos.Fecha = New Date(2026, 2, 25)
+        datos.Plazo = 5
+        Assert.AreEqual(New Date(2026, 3, 2), CDate(Tarea(GetType(ProcesoOF), "CalcularFecha", datos)))
+        datos.Fecha = New Date(2026, 3, 3)
+        datos.FechaInicio = True
+        Assert.AreEqual(New Date(2026, 2, 26), CDate(Tarea(GetType(ProcesoOF), "CalcularFecha", datos)))
+    End Sub
+
+    ''' <summary>
+    ''' A report's rejected line (OFControlRechazo) keeps its quantity the production units times the
+    ''' factor when the factor changes, as when the units change: 3 units at factor 2.5 are 7.5.
+    ''' </summary>
+    <Test()> Public Sub ElFactorDeUnRechazoMultiplicaSusUnidades()
+        Dim linea As New BusinessData
+        linea("QRechazadaUdProduccion") = 3
+        linea("QRechazada") = 3
+        linea = New OFControlRechazo().ApplyBusinessRule("FactorProduccion", 2.5, linea, New BusinessData)
+        Assert.AreEqual(7.5, CDbl(linea("QRechazada")), 0.0001)
+    End Sub
+
+    ''' <summary>
+    ''' The same for a report's doubtful line (OFControlDudosa): 3 units at factor 2.5 are 7.5.
+    ''' </summary>
+    <Test()> Public Sub ElFactorDeUnaDudosaMultiplicaSusUnidades()
+        Dim linea As New BusinessData
+        linea("QDudosaUdProduccion") = 3
+        linea("QDudosa") = 3
+        linea = New OFControlDudosa().ApplyBusinessRule("FactorProduccion", 2.5, linea, New BusinessData)
+        Assert.AreEqual(7.5, CDbl(linea("QDudosa")), 0.0001)
+    End Sub
+
+    ''' <summary>
+    ''' Moving an order's operation to an alternative centre of its route step (OrdenRuta.CambioCentro)
+    ''' takes the step's times with their units: the execution time unit back to the step's minutes.
+    ''' </summary>
+    <Test()> Public Sub ElCentroAlternativoDeLaOperacionLeDaLaUnidadDeTiempoDeLaRuta()
+        Dim comp As String = Componente(mAlmacen, 100, 2)
+        Dim art As String = Fabricado(comp, 1)
+        Dim otro As String = Centro(30)
+        Dim idRutaOp As Integer = New Ruta().Filter(New StringFilterItem("IDArticulo", art)).Rows(0)("IDRutaOp")
+        Insertar(New RutaAlternativo(), "ID", NuevoID(), "IDRutaOp", idRutaOp, "IDCentro", otro)
+        Dim orden As DataRow = OrdenCreada(CrearOF(art, mAlmacen, 10, enumofoTipoOrigen.ofPedido, "PV-10"))
+
+        Dim op As DataRow = Operaciones(orden("IDOrden")).Rows(0)
+        op("UdTiempoEjec") = CInt(enumstdUdTiempo.Horas)
+        op = New OrdenRuta().ApplyBusinessRule("IDCentro", otro, op, New BusinessData)
+        Assert.AreEqual(otro, op("IDCentro"))
+        Assert.AreEqual(CInt(enumstdUdTiempo.Minutos), CInt(op("UdTiempoEjec")))
+    End Sub
+
 End Class
