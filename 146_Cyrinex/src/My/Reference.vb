@@ -35,7 +35,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=xExpertis50DevBodega;Persist Security Info=True;User ID=sa;Password=<password>")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=xExpertis50DevBodega;Persist Security Info=True")>  _
         Public ReadOnly Property xExpertis50DevBodegaConnectionString() As String
             Get
                 ' The indexer key must match the property name exactly. An unknown key throws
