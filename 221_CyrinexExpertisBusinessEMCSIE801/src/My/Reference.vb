@@ -41,7 +41,7 @@ Namespace My
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=xExpertis50DevBodega;Persist Security Info"& _ 
-            "=True;User ID=sa;Password=<password>")>  _
+            "=True")>  _
         Public ReadOnly Property xExpertis50DevBodegaConnectionString() As String
             Get
                 ' The indexer looks the setting up by name. The string must stay identical to the
