@@ -22,7 +22,7 @@ Namespace My
         <System.Configuration.ApplicationScopedSettingAttribute(), _
          System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          System.Configuration.SpecialSettingAttribute(System.Configuration.SpecialSetting.ConnectionString), _
-         System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=xExpertis50DevBodega;Persist Security Info=True;User ID=sa;Password=<password>")> _
+         System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example;Initial Catalog=xExpertis50DevBodega;Persist Security Info=True")> _
         Public ReadOnly Property xExpertis50DevBodegaConnectionString() As String
             Get
                 Return CStr(Me("xExpertis50DevBodegaConnectionString"))
