@@ -159,8 +159,13 @@ Public Class frmSelOrdenIniciada
             'Buscar Desc Orden
 
             Dim flt As New Cyrinex.Expertis.Engine.Filter
-            ' The text must convert to an integer; CInt throws otherwise.
-            flt.Add(New Cyrinex.Expertis.Engine.FilterItem("NOrden", CInt(Me.txtNOrden.Text)))
+            ' Text that is not an integer finds no order and leaves OK disabled.
+            Dim intNOrden As Integer
+            If Not Integer.TryParse(Me.txtNOrden.Text, intNOrden) Then
+                MyBase.btnOk.Enabled = False
+                Exit Sub
+            End If
+            flt.Add(New Cyrinex.Expertis.Engine.FilterItem("NOrden", intNOrden))
 
             ' Cargarmos el DV
             Dim dv As DataView = CType(Me.gridOrden.DataSource, System.Data.DataView)
