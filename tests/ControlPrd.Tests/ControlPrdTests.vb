@@ -142,6 +142,51 @@
         Assert.AreEqual(1, Fichero().Rows.Count)
     End Sub
 
+    ' Letters in the order box find no order: OK stays off instead of the step failing.
+    <Test()> Public Sub LetrasEnElNumeroDeOrdenNoDejanAceptar()
+        Opcion("Inicio Operación")
+        Teclear(Sub() Pulsar(Campo(Of Control)(Paso(Of ControlPrdNET.frmSelOperario)(), "txtIdOperario")), "1170")
+        Pulsar(Paso(Of ControlPrdNET.frmSelOperario)().btnOk)
+        Dim centro As ControlPrdNET.frmSelCentro = Paso(Of ControlPrdNET.frmSelCentro)()
+        centro.txtIdCentro.Text = "C117PRE"
+        Pulsar(centro.btnOk)
+        Dim orden As ControlPrdNET.frmSelOrden = Paso(Of ControlPrdNET.frmSelOrden)()
+        Dim numero As Control = Campo(Of Control)(orden, "txtNOrden")
+        numero.Text = "A1"
+        Pantallas.Salir(numero)
+        Assert.IsFalse(orden.btnOk.Enabled)
+    End Sub
+
+    ' An incident tapped again is deselected: the quantity goes without it.
+    <Test()> Public Sub UnaIncidenciaDesmarcadaNoSeGuarda()
+        Opcion("Inicio Operación")
+        Teclear(Sub() Pulsar(Campo(Of Control)(Paso(Of ControlPrdNET.frmSelOperario)(), "txtIdOperario")), "1170")
+        Pulsar(Paso(Of ControlPrdNET.frmSelOperario)().btnOk)
+        Dim centro As ControlPrdNET.frmSelCentro = Paso(Of ControlPrdNET.frmSelCentro)()
+        centro.txtIdCentro.Text = "C117PRE"
+        Pulsar(centro.btnOk)
+        Pulsar(Paso(Of ControlPrdNET.frmSelOrden)().btnOk)
+        Pulsar(Paso(Of ControlPrdNET.frmSelFecha)().btnOk)
+        Dim hora As ControlPrdNET.frmSelHora = Paso(Of ControlPrdNET.frmSelHora)()
+        hora.txtHora.Text = "08:00"
+        Pulsar(hora.btnOk)
+
+        Opcion("Fin Operación")
+        Pulsar(Paso(Of ControlPrdNET.frmSelOrdenIniciada)().btnOk)
+        Pulsar(Paso(Of ControlPrdNET.frmSelFecha)().btnOk)
+        hora = Paso(Of ControlPrdNET.frmSelHora)()
+        hora.txtHora.Text = "10:00"
+        Pulsar(hora.btnOk)
+        Dim cantidad As ControlPrdNET.frmSelCantidad = Paso(Of ControlPrdNET.frmSelCantidad)()
+        Dim averia As ControlPrdNET.Boton = Botones(cantidad).Single(Function(b) CStr(b.Tag) = "AVERIA")
+        Pulsar(averia)
+        Pulsar(averia)
+        Assert.IsFalse(averia.Selected)
+        Teclear(Sub() Pulsar(Campo(Of Control)(cantidad, "txtQBuena")), "15")
+        Pantallas.Responder(Sub() Pulsar(cantidad.btnOk))
+        Assert.AreEqual(String.Empty, mForm.dtOFControl.Rows(0)("IDIncidencia").ToString())
+    End Sub
+
 #Region " Ayudas "
 
     Private Shared Function Campo(Of T)(ByVal form As Object, ByVal nombre As String) As T
