@@ -42,6 +42,16 @@
         Assert.IsTrue(ShellSession.Shell.MdiChildren.Any(Function(f) f.GetType().FullName = "Cyrinex.Expertis.Engine.UI.ReportViewer"))
     End Sub
 
+    ' The 349 file alone, chosen after the year, offers the declarations (the purchases' 2 of last year).
+    <Test()> Public Sub ElFichero349SoloOfreceLasDeclaraciones()
+        Dim form As Form = Ayudas.Abrir("INFORMETESORERIA")
+        Ayudas.Valor(form, "fwiAño2", Año)
+        Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "fwiDisquete349").Checked = True
+        Dim desde As Cyrinex.Expertis.Engine.UI.ComboBox = Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "fwiDeclaracionDesde")
+        Assert.IsNotNull(desde.DataSource)
+        CollectionAssert.Contains(Valores(desde, "NDeclaracionIVA"), "2")
+    End Sub
+
     <Test()> Public Sub SinAñoNoSeImprime()
         Dim form As Form = Ayudas.Abrir("INFORMETESORERIA")
         Dim textos As List(Of String) = Ayudas.Responder(Sub() Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "cmbAceptar").PerformClick(), DialogResult.OK)
