@@ -81,6 +81,28 @@
         End Try
     End Sub
 
+    ' With no rate of USD in this year's range, changing a date box again keeps the range: the
+    ' rate of 2024 stays hidden.
+    <Test()> Public Sub UnRangoSinCambiosSeMantieneAlCambiarOtraFecha()
+        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram("MMONEDA"), GridMnto)
+        Try
+            form.Grid.Row = Pantallas.Campo(form.Grid, "IDMoneda").IndexOf("USD")
+            Application.DoEvents()
+            Dim filas As Integer = -1
+            Pantallas.Responder(Sub() form.Grid.UiCommandManager1.ContextMenus("LinesContextMenu").Commands("Acceso a Cambios").PerformClick(),
+                                Function(dialogo As Form)
+                                    Dim hasta As Cyrinex.Expertis.Engine.UI.CalendarBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.CalendarBox)(dialogo, "cbxFechaHasta")
+                                    hasta.Value = New Date(Date.Today.Year, 12, 30)
+                                    GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(hasta, New Object() {EventArgs.Empty})
+                                    filas = Pantallas.Control(Of Grid)(dialogo, "gridHistoricoMoneda").RowCount
+                                    Return DialogResult.Cancel
+                                End Function)
+            Assert.AreEqual(0, filas)
+        Finally
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     Private Const RatesBCE As String =
         "<?xml version=""1.0"" encoding=""UTF-8""?>" &
         "<gesmes:Envelope xmlns:gesmes=""http://www.gesmes.org/xml/2002-08-01"" xmlns=""http://www.ecb.int/vocabulary/2002-08-01/eurofxref"">" &
