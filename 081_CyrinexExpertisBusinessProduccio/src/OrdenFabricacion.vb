@@ -413,9 +413,6 @@ Public Class OrdenFabricacion
     ''' </summary>
     <Task()> Public Shared Function CalcularFecha(ByVal data As DatosCalcularFecha, ByVal services As ServiceProvider) As Date
 
-        Dim Dia As Integer = data.Fecha.Day
-        Dim Mes As Integer = data.Fecha.Month
-        Dim Ano As Integer = data.Fecha.Year
         Dim Aux As Double
         Dim Lote As Integer
         
@@ -435,59 +432,10 @@ Public Class OrdenFabricacion
         End If
 
         If data.FechaInicio Then
-            Dia = Dia - data.Plazo
-            While Dia < 1
-                Mes = Mes - 1
-                If Mes < 1 Then
-                    Mes = 12
-                    Ano = Ano - 1
-                End If
-                Dia = Dia + Date.DaysInMonth(Ano, Mes)
-            End While
+            Return data.Fecha.AddDays(-data.Plazo)
         Else
-            Dia = Dia + data.Plazo
-            While Dia > Date.DaysInMonth(Ano, Mes)
-                Dia = Dia - Date.DaysInMonth(Ano, Mes)
-                Mes = Mes + 1
-                If Mes > 12 Then
-                    Mes = 1
-                    Ano = Ano + 1
-                End If
-            End While
+            Return data.Fecha.AddDays(data.Plazo)
         End If
-
-        ' Both directions roll over with each month's actual length, so the day is already
-        ' valid here: 25 February plus 5 gives 2 March.
-        If Dia > 31 Then
-            Dia = Dia - 31
-            Mes = Mes + 1
-            If Mes > 12 Then
-                Mes = Mes - 12
-                Ano = Ano + 1
-            End If
-        End If
-
-        ' New Date throws for a day the month does not have, so the day is pushed forward
-        ' until the constructor accepts it.
-        Dim Comprobar As Boolean = False
-        While Not Comprobar
-            Try
-                Dim Aux1 As New Date(Ano, Mes, Dia)
-                Comprobar = True
-            Catch ex As Exception
-                Dia = Dia + 1
-                If Dia > 31 Then
-                    Dia = Dia - 31
-                    Mes = Mes + 1
-                    If Mes > 12 Then
-                        Mes = Mes - 12
-                        Ano = Ano + 1
-                    End If
-                End If
-            End Try
-        End While
-
-        Return New Date(Ano, Mes, Dia)
     End Function
 
     <Serializable()> _

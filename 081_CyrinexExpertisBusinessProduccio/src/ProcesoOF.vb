@@ -1432,16 +1432,9 @@ Public Class ProcesoOF
         ' lots needed, rounded up. Example: DblQ 120 with LoteMinimo 50 gives 2.4, so 3 lots,
         ' and a Plazo of 4 becomes 12 days. Plazo is overwritten on the object that was passed
         ' in.
-        Dim vDiaD, vLoteMin As Integer
-        Dim vMesD As Integer
-        Dim vAnoD As Integer
-        Dim ddm As Date
-        Dim bFecha As Boolean = False
+        Dim vLoteMin As Integer
         Dim vDblPorc As Double
         Dim daDatosArtAlm As DataTable
-        vDiaD = data.Fecha.Day
-        vMesD = data.Fecha.Month
-        vAnoD = data.Fecha.Year
         'LoteMinimo
         Dim olArticuloAlmacen As New ArticuloAlmacen
         daDatosArtAlm = olArticuloAlmacen.SelOnPrimaryKey(data.IDArticulo, data.IDAlmacen)
@@ -1458,47 +1451,10 @@ Public Class ProcesoOF
         End If
 
         If data.FechaInicio Then
-            ddm = data.Fecha.AddDays(-data.Plazo)
+            Return data.Fecha.AddDays(-data.Plazo)
         Else
-            ddm = data.Fecha.AddDays(data.Plazo)
+            Return data.Fecha.AddDays(data.Plazo)
         End If
-        vDiaD = ddm.Day
-        vMesD = ddm.Month
-        vAnoD = ddm.Year
-
-        ' The day, month and year come from calendar arithmetic, so the day is always valid
-        ' for its month. Example: 28 Jan plus 12 gives 9 February.
-        If vDiaD > 31 Then
-            vDiaD = vDiaD - 31
-            vMesD = vMesD + 1
-            If vMesD > 12 Then
-                vMesD = vMesD - 12
-                vAnoD = vAnoD + 1
-            End If
-        End If
-
-        bFecha = False
-        While bFecha = False
-            ' New Date throws for a day that does not exist in the month, such as 30 February.
-            ' The loop then moves forward one day at a time, rolling over the month and year,
-            ' until a valid date is built.
-            Try
-                ddm = New Date(vAnoD, vMesD, vDiaD)
-                bFecha = True
-            Catch ex As Exception
-                vDiaD = vDiaD + 1
-                If vDiaD > 31 Then
-                    vDiaD = vDiaD - 31
-                    vMesD = vMesD + 1
-                    If vMesD > 12 Then
-                        vMesD = vMesD - 12
-                        vAnoD = vAnoD + 1
-                    End If
-                End If
-            End Try
-        End While
-
-        Return New Date(vAnoD, vMesD, vDiaD)
 
     End Function
 #End Region
