@@ -437,7 +437,6 @@ Public Class PreventivoContadorHist
         Dim boContadorHist As New PreventivoContadorHist()
         Dim dt As DataTable
         Dim QueFechaCojo As Date
-        Dim drLinea As DataView
         Dim sIDLineaAlbaran As Integer
         Dim sIDLineaAlbaranRetorno As Integer
         Dim valor As Integer
@@ -524,31 +523,7 @@ Public Class PreventivoContadorHist
                             Else
                                 iValorAnterior = 0
                             End If
-                            If Not dtLecturaMarcas Is Nothing Then
-                                If dtLecturaMarcas.Rows.Count > 0 Then
-                                    ' Return notes are matched through IDLineaAlbaranDeposito
-                                    ' and other notes through IDLineaAlbaran. The matched line
-                                    ' supplies the reading date and the line IDs stored on the
-                                    ' history row.
-                                    If AreEquals(dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran"), strTipoAlbaranRetorno) Then
-                                        drLinea = dtLecturaMarcas.DefaultView
-                                        drLinea.RowFilter = strFiltro & " and  IDLineaAlbaranDeposito=" & Nz(dr.Item("IDLineaAlbaranDeposito"), 0)
-                                    Else
-                                        drLinea = dtLecturaMarcas.DefaultView
-                                        drLinea.RowFilter = strFiltro & " and  IDLineaAlbaran=" & Nz(dr.Item("IDLineaAlbaran"), 0)
-                                    End If
-                                    If drLinea.Count > 0 Then
-                                        FechaPosterior = CType(drLinea(0).Row.Item("CantidadMarcaFecha2"), Date)
-                                        If dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran") = strTipoAlbaranRetorno Then
-                                            bRetorno = True
-                                            sIDLineaAlbaranRetorno = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
-                                            sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaranDeposito"))
-                                        Else
-                                            sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
-                                        End If
-                                    End If
-                                End If
-                            End If
+                            LeerLineaAlbaranMarcas(dtLecturaMarcas, strFiltro, strTipoAlbaranRetorno, dr, FechaPosterior, bRetorno, sIDLineaAlbaran, sIDLineaAlbaranRetorno)
                             drContHist = dtContadorHist.NewRow
                             drContHist.Item("IDHistoricoContador") = AdminData.GetAutoNumeric
                             drContHist.Item("IDContadorPrev") = dr.Item("IDContadorPrev")
@@ -608,25 +583,7 @@ Public Class PreventivoContadorHist
                     drContHist.Item("IDOperario") = data.IDOperario
 
                     If data.ActualizaAlbaran Then
-                        If Not dtLecturaMarcas Is Nothing AndAlso dtLecturaMarcas.Rows.Count > 0 Then
-                            If AreEquals(dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran"), strTipoAlbaranRetorno) Then
-                                drLinea = dtLecturaMarcas.DefaultView
-                                drLinea.RowFilter = strFiltro & " and  IDLineaAlbaranDeposito=" & Nz(dr.Item("IDLineaAlbaranDeposito"), 0)
-                            Else
-                                drLinea = dtLecturaMarcas.DefaultView
-                                drLinea.RowFilter = strFiltro & " and  IDLineaAlbaran=" & Nz(dr.Item("IDLineaAlbaran"), 0)
-                            End If
-                            If drLinea.Count > 0 Then
-                                FechaPosterior = CType(drLinea(0).Row.Item("CantidadMarcaFecha2"), Date)
-                                If dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran") = strTipoAlbaranRetorno Then
-                                    bRetorno = True
-                                    sIDLineaAlbaranRetorno = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
-                                    sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaranDeposito"))
-                                Else
-                                    sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
-                                End If
-                            End If
-                        End If
+                        LeerLineaAlbaranMarcas(dtLecturaMarcas, strFiltro, strTipoAlbaranRetorno, dr, FechaPosterior, bRetorno, sIDLineaAlbaran, sIDLineaAlbaranRetorno)
                         drContHist.Item("IDLineaAlbaran") = sIDLineaAlbaran
                         If bRetorno Then
                             drContHist.Item("IDLineaAlbaranRetorno") = sIDLineaAlbaranRetorno
@@ -659,6 +616,34 @@ Public Class PreventivoContadorHist
 
         Return dtErrores
     End Function
+
+    ''' <summary>
+    ''' Return notes are matched through IDLineaAlbaranDeposito and other notes through IDLineaAlbaran.
+    ''' The matched line supplies the reading date and the line IDs stored on the history row; with no
+    ''' read notes or no matching line they keep their values.
+    ''' </summary>
+    Private Shared Sub LeerLineaAlbaranMarcas(ByVal dtLecturaMarcas As DataTable, ByVal strFiltro As String, ByVal strTipoAlbaranRetorno As String, ByVal dr As DataRow, _
+                                              ByRef FechaPosterior As Date, ByRef bRetorno As Boolean, ByRef sIDLineaAlbaran As Integer, ByRef sIDLineaAlbaranRetorno As Integer)
+        If dtLecturaMarcas Is Nothing OrElse dtLecturaMarcas.Rows.Count = 0 Then Exit Sub
+        Dim drLinea As DataView
+        If AreEquals(dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran"), strTipoAlbaranRetorno) Then
+            drLinea = dtLecturaMarcas.DefaultView
+            drLinea.RowFilter = strFiltro & " and  IDLineaAlbaranDeposito=" & Nz(dr.Item("IDLineaAlbaranDeposito"), 0)
+        Else
+            drLinea = dtLecturaMarcas.DefaultView
+            drLinea.RowFilter = strFiltro & " and  IDLineaAlbaran=" & Nz(dr.Item("IDLineaAlbaran"), 0)
+        End If
+        If drLinea.Count > 0 Then
+            FechaPosterior = CType(drLinea(0).Row.Item("CantidadMarcaFecha2"), Date)
+            If dtLecturaMarcas.Rows(0).Item("IDTipoAlbaran") = strTipoAlbaranRetorno Then
+                bRetorno = True
+                sIDLineaAlbaranRetorno = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
+                sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaranDeposito"))
+            Else
+                sIDLineaAlbaran = CInt(drLinea(0).Row.Item("IDLineaAlbaran"))
+            End If
+        End If
+    End Sub
 
     <Serializable()> Public Class DatosActuaContador
         Public IDProcess As String
