@@ -194,10 +194,11 @@ Partial Public Class ScriptEvalFicheros
 
         'Los índices generados se refieren a la vista completa de 'DataViewEvaluacion'
         Dim DvEvaluacion As New DataView(DvPlantillaFichero.Table, "", StrOrder, DataViewRowState.CurrentRows)
+        Dim FilasPlantilla As New HashSet(Of DataRow)(DvPlantillaFichero.Cast(Of DataRowView).Select(Function(v) v.Row))
 
         For r = 0 To DvEvaluacion.Count() - 1
             MyRow = DvEvaluacion.Item(r)
-            If Not ContieneFila(DvPlantillaFichero, MyRow) Then Continue For
+            If Not FilasPlantilla.Contains(MyRow.Row) Then Continue For
 
             Select Case CType(MyRow("Tipo"), enumtbTipoDeclaracion)
                 Case enumtbTipoDeclaracion.TextoEstatico
@@ -267,7 +268,7 @@ Partial Public Class ScriptEvalFicheros
 
         For r = 0 To DvEvaluacion.Count() - 1
             MyRow = DvEvaluacion.Item(r)
-            If Not ContieneFila(DvPlantillaFichero, MyRow) Then Continue For
+            If Not FilasPlantilla.Contains(MyRow.Row) Then Continue For
 
             If CType(MyRow("Tipo"), enumtbTipoDeclaracion) = enumtbTipoDeclaracion.Validacion Then
                 If MyRow("TipoDato") = TiposDatosExpertis.Cadena OrElse _
@@ -286,13 +287,6 @@ Partial Public Class ScriptEvalFicheros
         Next
 
         Return Str_Code.ToString()
-    End Function
-
-    Private Function ContieneFila(ByVal dv As DataView, ByVal MyRow As DataRowView) As Boolean
-        For i As Integer = 0 To dv.Count - 1
-            If dv.Item(i).Row Is MyRow.Row Then Return True
-        Next
-        Return False
     End Function
 
     Private Function ReemplazarFuncionesPlantilla(ByVal StrExpresion As String, ByVal IntLongitud As Integer, _
