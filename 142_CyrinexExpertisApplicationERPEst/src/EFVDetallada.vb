@@ -215,7 +215,7 @@ AndAlso ([Global].Length(Me.FwiIDObra.Value) = 0 And [Global].Length(Me.FwiIdCon
                 End If
 
                 'Campos del grid para consulta
-                If Me.ChkDetalle.Checked = True Then
+                If Me.ChkDetalle.Checked = True AndAlso Me.fwiMonedaA.Checked = True Then
                     Me.ViewName = "vFrmEstadisticaFVDetalladaAKits"
                     Me.Grid.ViewName = "vFrmEstadisticaFVDetalladaAKits"
                 End If
