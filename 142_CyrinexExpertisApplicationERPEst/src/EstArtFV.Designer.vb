@@ -95,6 +95,7 @@ Partial Public Class EstArtFV
         Me.fwiImporte = New Cyrinex.Expertis.Engine.UI.RadioButton
         Me.Label1 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label13 = New Cyrinex.Expertis.Engine.UI.Label
+        Me.Label12 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label11 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label10 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label9 = New Cyrinex.Expertis.Engine.UI.Label
@@ -201,6 +202,7 @@ Partial Public Class EstArtFV
         '
         'MainPanel
         '
+        Me.MainPanel.Controls.Add(Me.Label12)
         Me.MainPanel.Controls.Add(Me.Label11)
         Me.MainPanel.Controls.Add(Me.Label10)
         Me.MainPanel.Controls.Add(Me.Label9)
@@ -238,6 +240,7 @@ Partial Public Class EstArtFV
         Me.MainPanel.Controls.SetChildIndex(Me.Label9, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.Label10, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.Label11, 0)
+        Me.MainPanel.Controls.SetChildIndex(Me.Label12, 0)
         '
         'ExecuteActions
         '
@@ -502,6 +505,14 @@ Partial Public Class EstArtFV
         Me.Label13.Size = New System.Drawing.Size(24, 14)
         Me.Label13.TabIndex = 4
         Me.Label13.Text = "Diciembre"
+        '
+        'Label12
+        '
+        Me.Label12.Location = New System.Drawing.Point(352, 42)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(24, 14)
+        Me.Label12.TabIndex = 5
+        Me.Label12.Text = "Noviembre"
         '
         'Label11
         '
