@@ -85,6 +85,7 @@ Partial Class EstClteFV
         Me.fwiMarzo = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
         Me.fwiAbril = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
         Me.fwiMayo = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
+        Me.fwiJunio = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
         Me.fwiJulio = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
         Me.fwiAgosto = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
         Me.fwiSeptiembre = New Cyrinex.Expertis.Engine.UI.NumericTextBox()
@@ -142,6 +143,7 @@ Partial Class EstClteFV
         Me.FilterPanel.Controls.Add(Me.fwiMarzo)
         Me.FilterPanel.Controls.Add(Me.fwiAbril)
         Me.FilterPanel.Controls.Add(Me.fwiMayo)
+        Me.FilterPanel.Controls.Add(Me.fwiJunio)
         Me.FilterPanel.Controls.Add(Me.fwiJulio)
         Me.FilterPanel.Controls.Add(Me.fwiAgosto)
         Me.FilterPanel.Controls.Add(Me.fwiSeptiembre)
@@ -360,7 +362,7 @@ Partial Class EstClteFV
         '
         'lblcfwiFamilia
         '
-        Me.TryDataBinding(Me.lblcfwiFamilia, New System.Windows.Forms.Binding("Text", Me.fwiFamilia, "IDFamilia"))
+        Me.TryDataBinding(Me.lblcfwiFamilia, New System.Windows.Forms.Binding("Text", Me.fwiFamilia, "DescFamilia"))
         Me.lblcfwiFamilia.Location = New System.Drawing.Point(166, 379)
         Me.lblcfwiFamilia.Name = "lblcfwiFamilia"
         Me.lblcfwiFamilia.Size = New System.Drawing.Size(257, 19)
@@ -432,6 +434,14 @@ Partial Class EstClteFV
         Me.fwiMayo.Name = "fwiMayo"
         Me.fwiMayo.Size = New System.Drawing.Size(78, 21)
         Me.fwiMayo.TabIndex = 18
+        '
+        'fwiJunio
+        '
+        Me.fwiJunio.Enabled = False
+        Me.fwiJunio.Location = New System.Drawing.Point(156, 59)
+        Me.fwiJunio.Name = "fwiJunio"
+        Me.fwiJunio.Size = New System.Drawing.Size(78, 21)
+        Me.fwiJunio.TabIndex = 19
         '
         'fwiJulio
         '
