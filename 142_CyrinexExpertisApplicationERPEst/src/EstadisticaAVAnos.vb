@@ -525,7 +525,7 @@ Public Class EstadisticaAVAnos
         ' Control.Visible reads False while pnlMonedas is hidden. This check therefore detects
         ' that quantity mode hid the currency controls.
         If Not Me.optMonedaB.Visible Then
-            Me.optImporte.Checked = False
+            Me.optImporte.Checked = True
             Me.optMonedaA.Checked = True
             Me.lblAbrMoneda.Visible = True
             Me.pnlMonedas.Visible = True
