@@ -68,13 +68,13 @@ Public Class EstadisticaFVAnos
     End Sub
 
     Private Sub LoadEnums()
-        ' One enumBoolean list serves all three yes/no filters. None means "no filter", and the
+        ' Each yes/no filter has its own enumBoolean list. None means "no filter", and the
         ' query and report code skip the filter whenever the value is None.
         Dim data As New EnumData("enumBoolean")
         Me.cbxExtranjero.DataSource = data
-        Me.cbxCEE.DataSource = data
+        Me.cbxCEE.DataSource = New EnumData("enumBoolean")
 
-        Me.cbxEmpresaGrupo.DataSource = data
+        Me.cbxEmpresaGrupo.DataSource = New EnumData("enumBoolean")
     End Sub
 
     ''' <summary>
@@ -390,6 +390,8 @@ Public Class EstadisticaFVAnos
     Private Sub optImporteNeto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optImporteNeto.Click
         If Not Me.optMonedaB.Visible Then
             Me.optCantidad.Checked = False
+            Me.lblMonedaA.Visible = True
+            Me.lblMonedaB.Visible = False
             Me.optMonedaA.Checked = True
             Me.lblAbrMoneda.Visible = True
             Me.pnlMonedas.Visible = True
