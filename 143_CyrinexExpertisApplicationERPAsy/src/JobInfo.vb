@@ -86,9 +86,7 @@ Public Class JobInfo
     Private Sub grxHistory_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles grxHistory.FormattingRow
         ' EndState is used directly as the index of the image shown in the end date cell.
         e.Row.Cells("FechaFin").ImageIndex = CInt(e.Row.Cells("EndState").Value)
-        If grxHistory.Row > 0 Then
-            e.Row.Cells("Icon").ToolTipText = Me.grxHistory.GetRow(Me.grxHistory.Row).Cells("Descripcion").Value & String.Empty
-        End If
+        e.Row.Cells("Icon").ToolTipText = e.Row.Cells("Descripcion").Value & String.Empty
     End Sub
 
     Private Sub grxHistory_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grxHistory.SelectionChanged
