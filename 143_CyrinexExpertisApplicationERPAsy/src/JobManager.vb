@@ -72,6 +72,7 @@ Public Class JobManager
         mobjTimer = New Timer
         AddHandler mobjTimer.Elapsed, AddressOf OnTimeEvent
         mobjTimer.Interval = 5000
+        mobjTimer.SynchronizingObject = Me
 
         ' This is cleared last, so the CheckedChanged fired by rdbMyUser during load does not
         ' filter before the grid has a data source.
@@ -209,6 +210,7 @@ Public Class JobManager
         LoadJobs(True)
         ApplyLocalFilter(CType(Grid.DataSource, DataTable))
         Me.Grid.Refetch()
+        mobjTimer.Enabled = True
     End Sub
 
     Private Sub JobManager_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
