@@ -212,7 +212,7 @@ Public Class JobViewer
     End Sub
     Private Sub grxHistory_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles grxHistory.FormattingRow
         e.Row.Cells("FechaFin").ImageIndex = e.Row.Cells("EndState").Value
-        e.Row.Cells("Icon").ToolTipText = Me.grxHistory.GetRow(Me.grxHistory.Row).Cells("Descripcion").Value & String.Empty
+        e.Row.Cells("Icon").ToolTipText = e.Row.Cells("Descripcion").Value & String.Empty
     End Sub
 
     Private Sub grxHistory_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grxHistory.SelectionChanged
