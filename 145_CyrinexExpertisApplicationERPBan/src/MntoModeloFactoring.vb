@@ -49,8 +49,8 @@ Partial Public Class MntoModeloFactoring
                 flt.Clear()
                 flt.Add(New StringFilterItem("Tipo", .Value("Tipo") & String.Empty))
                 drSameCode = dt.Select(flt.Compose(New AdoFilterComposer))
-                ' Any row in the grid's table with the same Tipo rejects the record.
-                If Not IsNothing(drSameCode) AndAlso drSameCode.Length > 0 Then
+                ' When adding (Grid.Row is -1), any row in the grid's table with the same Tipo rejects the record.
+                If .Row = -1 AndAlso Not IsNothing(drSameCode) AndAlso drSameCode.Length > 0 Then
                     ExpertisApp.GenerateMessage("El Tipo introducido ya existe.", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     bValid = False
                 End If
