@@ -72,6 +72,7 @@ Public Class CIDiarioContProvisional
                 End If
             End With
         Catch ex As Exception
+            e.Cancel = True
             MessageBox.Show(ex.Message)
         End Try
     End Sub
