@@ -149,7 +149,11 @@ Public Class CIExtractos
             End If
 
             If Nz(fwiImporteHasta.Value, 0) <> 0 Then
-                fltH.Add(New NumberFilterItem(strCampoImporte, FilterOperator.GreaterThanOrEqual, fwiImporteHasta.Value * -1))
+                If Nz(fwiImporteDesde.Value, 0) <> 0 Then
+                    fltH.Add(New NumberFilterItem(strCampoImporte, FilterOperator.GreaterThanOrEqual, fwiImporteHasta.Value * -1))
+                Else
+                    fltD.Add(New NumberFilterItem(strCampoImporte, FilterOperator.GreaterThanOrEqual, fwiImporteHasta.Value * -1))
+                End If
                 fltD.Add(New NumberFilterItem(strCampoImporte, FilterOperator.LessThanOrEqual, fwiImporteHasta.Value))
             End If
 
