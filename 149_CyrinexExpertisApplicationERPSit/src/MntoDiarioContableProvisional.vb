@@ -84,6 +84,7 @@ Partial Public Class MntoDiarioContableProvisional
                 End If
             End With
         Catch ex As Exception
+            e.Cancel = True
             MessageBox.Show(ex.Message)
         End Try
 
