@@ -101,12 +101,14 @@ Public Class CIIVAVenta
 
         If Not dtListas Is Nothing Then
             Dim strIdListaRE As String = ExpertisApp.ExecuteTask(Of Business.SII.enumSIIListaCodigos, String)(AddressOf Business.SII.SIIGeneral.GetIDLista, Business.SII.enumSIIListaCodigos.enumLTC06_IDClaveRegimenEspecial)
-            Dim dtClaveRE As DataTable = (From c In dtListas Where Not c.IsNull("IDLista") AndAlso c("IDLista") = strIdListaRE Select c).CopyToDataTable()
+            Dim qryClaveRE As IEnumerable(Of DataRow) = From c In dtListas Where Not c.IsNull("IDLista") AndAlso c("IDLista") = strIdListaRE Select c
+            Dim dtClaveRE As DataTable = If(qryClaveRE.Any(), qryClaveRE.CopyToDataTable(), dtListas.Clone())
             GridIVA.Columns("IDClaveRegimenEspecial").DropDown.SetDataBinding(dtClaveRE, Nothing)
             GridBasesImponibles.Columns("IDClaveRegimenEspecial").DropDown.SetDataBinding(dtClaveRE, Nothing)
 
             Dim strIdListaTipoFra As String = ExpertisApp.ExecuteTask(Of Business.SII.enumSIIListaCodigos, String)(AddressOf Business.SII.SIIGeneral.GetIDLista, Business.SII.enumSIIListaCodigos.enumLTC02_IDClaveTipoFactura)
-            Dim dtClaveTipoFra As DataTable = (From c In dtListas Where Not c.IsNull("IDLista") AndAlso c("IDLista") = strIdListaTipoFra Select c).CopyToDataTable()
+            Dim qryClaveTipoFra As IEnumerable(Of DataRow) = From c In dtListas Where Not c.IsNull("IDLista") AndAlso c("IDLista") = strIdListaTipoFra Select c
+            Dim dtClaveTipoFra As DataTable = If(qryClaveTipoFra.Any(), qryClaveTipoFra.CopyToDataTable(), dtListas.Clone())
             GridIVA.Columns("IDClaveTipoFactura").DropDown.SetDataBinding(dtClaveTipoFra, Nothing)
             GridBasesImponibles.Columns("IDClaveTipoFactura").DropDown.SetDataBinding(dtClaveTipoFra, Nothing)
         End If
@@ -400,11 +402,12 @@ Public Class CIIVAVenta
                 ExpertisApp.OpenReport(rptIVA)
             End If
 
-            frmInf.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             CommonMembers.DesmarcarRegistro(miGuid, FilterType.Numeric)
             Exit Sub
+        Finally
+            If Not frmInf Is Nothing Then frmInf.Dispose()
         End Try
     End Sub
 
@@ -518,11 +521,11 @@ Public Class CIIVAVenta
         End If
 
         ' declarado
-        If cboDeclarado.Value = 0 Then
+        If Nz(cboDeclarado.Value, 2) = 0 Then
             ' An undeclared invoice is one with no declaration number, whatever its declaration
             ' year.
             f.Add(New IsNullFilterItem("NDeclaracionIVA", True))
-        ElseIf cboDeclarado.Value = 1 Then
+        ElseIf Nz(cboDeclarado.Value, 2) = 1 Then
             f.Add(New IsNullFilterItem("NDeclaracionIVA", False))
         End If
 
@@ -602,7 +605,7 @@ Public Class CIIVAVenta
     End Sub
 
     Protected Overridable Sub cbo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboEjercicio.Validating, cboContador.Validating, cboAñoDeclaracionIVA.Validating, cboNDeclaracionIVA.Validating, cboTipoIVA.Validating, cboTaxCode.Validating
-        If Not (Length(sender.Value) > 0 AndAlso sender.NotInList) Then
+        If Length(sender.Value) > 0 AndAlso sender.NotInList Then
             e.Cancel = True
             ExpertisApp.GenerateMessage("Sólo se permiten datos de la lista.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             sender.focus()
