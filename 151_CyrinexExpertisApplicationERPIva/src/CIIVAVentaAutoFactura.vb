@@ -266,9 +266,10 @@ Public Class CIIVAVentaAutoFactura
     Private Sub Grid_ColumnButtonClick(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles Grid.ColumnButtonClick
         ' Only the Ivas column opens the breakdown dialog, filtered to the current row's invoice.
         If e.Column.Key = "Ivas" Then
-            Dim oDialog As New frmIvas
-            oDialog.FilterCriteria = New NumberFilterItem("IDFactura", FilterOperator.Equal, Me.Grid.GetValue("IDFactura"))
-            oDialog.ShowDialog()
+            Using oDialog As New frmIvas
+                oDialog.FilterCriteria = New NumberFilterItem("IDFactura", FilterOperator.Equal, Me.Grid.GetValue("IDFactura"))
+                oDialog.ShowDialog()
+            End Using
         End If
     End Sub
 
