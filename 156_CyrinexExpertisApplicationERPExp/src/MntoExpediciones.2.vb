@@ -271,7 +271,7 @@ Partial Public Class MntoExpediciones
 
                 dtTipoAlbaran.DefaultView.Sort = "Sistema"
                 Dim fltParamBase As New Filter
-                For Each drTipoAlbaran As DataRow In dtTipoAlbaran.Rows
+                For Each drTipoAlbaran As DataRowView In dtTipoAlbaran.DefaultView
 
                     ' The filter object is reused, so it is cleared on every pass before the
                     ' next type's criterion is added.
