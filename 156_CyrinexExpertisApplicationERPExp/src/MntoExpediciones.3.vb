@@ -329,13 +329,13 @@ Partial Public Class MntoExpediciones
                 ' Añado los datos del LoteArticulo al dataset de formulario
                 mLotes.LoteCollection.Add(objLote, Me.Grid.GetValue("IDLineaPedido"))
 
-                ' Any exception in this block ends the action with no message. The
+                ' Any exception in this block ends the action with an error message. The
                 ' substitution and the lot selection may then be only partly recorded.
                 mlstArticulosCompatibles.Add(New DataArtCompatiblesExp(CInt(Me.Grid.GetValue("IDLineaPedido")), objFrmCdificComp.ArticulosCompatibles.CopyToDataTable, _
                                                                        objFrmCdificComp.IDDeposito, objFrmCdificComp.IDTipoOperacion, Now))
             End If
         Catch ex As Exception
-
+            ExpertisApp.GenerateMessage(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
