@@ -38,6 +38,7 @@ Public Class frmDireccionEnvio
         ' remain.
         imgInfo2.Visible = False
         imgInfo3.Visible = False
+        lblInfoAlmacen.Text = Nothing
 
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' Only the first row is read, and a null in Predeterminada, Bloqueado or Deposito
@@ -130,6 +131,9 @@ Err_Manager:
         imgInfo3.Width = imgInfo2.Width
         imgInfo3.Height = imgInfo2.Height
 
+        msctDireccion = New AdvancedSearch
+        msctDireccion.EntityName = "ClienteDireccion"
+
         Dim dt As DataTable
         dt = ObtenerDatosEnvio(mlngIDDireccion)
         If Not dt Is Nothing Then
@@ -156,9 +160,6 @@ Err_Manager:
             End If
         Else
         End If
-
-        msctDireccion = New AdvancedSearch
-        msctDireccion.EntityName = "ClienteDireccion"
 
         If Len(mstrIDCliente) > 0 Then
             Dim f As Filter
