@@ -225,9 +225,9 @@ Public Class MntoCentro
         End With
     End Sub
     ''' <summary>
-    ''' Runs on delete, update and add, so the totals follow every change to the rate grid.
+    ''' Runs after delete, update and add, so the totals follow every change to the rate grid.
     ''' </summary>
-    Private Sub jngTasa_Record(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles jngTasa.DeletingRecords, jngTasa.UpdatingRecord, jngTasa.AddingRecord
+    Private Sub jngTasa_Record(ByVal sender As Object, ByVal e As System.EventArgs) Handles jngTasa.RecordsDeleted, jngTasa.RecordUpdated, jngTasa.RecordAdded
         Dim f As New Janus.Windows.GridEX.GridEXFilterCondition(Me.jngTasa.Columns("IDEstado"), Janus.Windows.GridEX.ConditionOperator.Equal, True)
         Me.FwiTotalEjecucion.Value = Me.jngTasa.GetTotal(jngTasa.Columns("EjecucionValorA"), Janus.Windows.GridEX.AggregateFunction.Sum, f)
         Me.FwiTotalPreparacion.Value = Me.jngTasa.GetTotal(jngTasa.Columns("PreparacionValorA"), Janus.Windows.GridEX.AggregateFunction.Sum, f)
