@@ -127,6 +127,7 @@ Public Class CIEtiquetasMailing
         chxPreFactura.Checked = False
         chxPreEnvio.Checked = False
         chxPreGiro.Checked = False
+        chxGeneral.Checked = False
 
     End Sub
 
