@@ -444,7 +444,7 @@ Partial Public Class CtrlGrafico
     End Sub
 
     Private Sub CambiarAreaParam()
-        If Len(CInt(Me.MGraphicInfo.TipoAreaGrafico)) > 0 Then
+        If CInt(Me.MGraphicInfo.TipoAreaGrafico) <> -1 Then
             Me.CmbArea.Value = Me.MGraphicInfo.TipoAreaGrafico
             Me.CmbArea.Enabled = False
             Me.CmbArea.Visible = False
@@ -703,7 +703,7 @@ Partial Public Class CtrlGrafico
                         ' 0.12.
                         Punto.Value = CDbl(Math.Round((Fila(DtResult.Columns(IntFila).ColumnName) / IntUDMedida), 2))
                     Else
-                        Punto.Value = CDbl(Fila(DtResult.Columns(IntFila).ColumnName))
+                        Punto.Value = CDbl(Nz(Fila(DtResult.Columns(IntFila).ColumnName), 0))
                     End If
                     Serie.DataPoints.Add(Punto)
                 Next
@@ -889,7 +889,12 @@ Partial Public Class CtrlGrafico
 
     Private Sub CheckLblError()
         If Me.FrmGraphic.Controls.ContainsKey("LblError") Then
+            Dim LblError As Control = Me.FrmGraphic.Controls("LblError")
+            Dim Fuente As System.Drawing.Font = LblError.Font
             Me.FrmGraphic.Controls.RemoveByKey("LblError")
+            RemoveHandler LblError.MouseUp, AddressOf RaiseMouseUp
+            LblError.Dispose()
+            Fuente.Dispose()
         End If
     End Sub
 
