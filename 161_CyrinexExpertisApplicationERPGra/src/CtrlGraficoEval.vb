@@ -479,6 +479,9 @@ Public Class CtrlGraficoEval
   End Sub
 
   Private Sub LoadGraphicLegend()
+    If CtrlGraphic1.ChartGraphic.Legend Is Nothing Then
+      CtrlGraphic1.ChartGraphic.Legend = New Infragistics.Windows.Chart.Legend()
+    End If
     CtrlGraphic1.ChartGraphic.Legend.Name = "Leyenda"
     CtrlGraphic1.ChartGraphic.Legend.Visible = ChkVerLeyenda.Checked
   End Sub
@@ -621,8 +624,12 @@ Public Class CtrlGraficoEval
 
   Private Sub CheckLblError()
     If Me.Controls.ContainsKey("LblError") Then
-      ' RemoveByKey only detaches the label from Controls.
+      ' RemoveByKey detaches the label from Controls. The label and its font are then disposed.
+      Dim Lbl As Control = Me.Controls("LblError")
+      Dim CFont As Font = Lbl.Font
       Me.Controls.RemoveByKey("LblError")
+      Lbl.Dispose()
+      CFont.Dispose()
       FrmOpciones.Visible = True
     End If
   End Sub
@@ -674,7 +681,7 @@ Public Class CtrlGraficoEval
   End Sub
 
   Private Sub CmbEstiloGrafico_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbEstiloGrafico.ValueChanged
-    If Not MBlnLoad Then
+    If Not MBlnLoad AndAlso MDsDatos IsNot Nothing Then
       ' Rebuilds the series only. Axes, title, legend and grids keep what BuildGraphic set.
       BuildGraphicInt()
     End If
@@ -693,6 +700,12 @@ Public Class CtrlGraficoEval
   ''' rebuilds only the series, not the grids.
   ''' </summary>
   Private Sub RdEvalPropuesta_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdSoloPerfilEval.Validated, RdEvalPropuesta.Validated
-    BuildGraphicInt()
+    If MDsDatos IsNot Nothing Then
+      Try
+        BuildGraphicInt()
+      Catch ex As Exception
+        BuildLblError()
+      End Try
+    End If
   End Sub
 End Class
