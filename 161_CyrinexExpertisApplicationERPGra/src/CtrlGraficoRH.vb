@@ -172,6 +172,9 @@ Public Class CtrlGraficoRH
     End Sub
 
     Private Sub LoadGraphicLegend()
+        If CtrlGraphic1.ChartGraphic.Legend Is Nothing Then
+            CtrlGraphic1.ChartGraphic.Legend = New Infragistics.Windows.Chart.Legend
+        End If
         CtrlGraphic1.ChartGraphic.Legend.Name = "Leyenda"
         CtrlGraphic1.ChartGraphic.Legend.Visible = ChkVerLeyenda.Checked
     End Sub
@@ -246,7 +249,11 @@ Public Class CtrlGraficoRH
 
     Private Sub CheckLblError()
         If Me.Controls.ContainsKey("LblError") Then
-            Me.Controls.RemoveByKey("LblError")
+            Dim Lbl As Control = Me.Controls("LblError")
+            Dim F As Font = Lbl.Font
+            Me.Controls.Remove(Lbl)
+            Lbl.Dispose()
+            F.Dispose()
             Me.FrmGraphic.Visible = True
             Me.FrmOpciones.Visible = True
         End If
