@@ -54,6 +54,7 @@ Public Class CtrlGraphicRH
                     ' anything else.
                     FormToShow.RangoEdad = CType(point.Label, Integer)
                     FormToShow.ShowDialog()
+                    FormToShow.Dispose()
                 End If
                 e.Handled = True
                 Exit Sub
