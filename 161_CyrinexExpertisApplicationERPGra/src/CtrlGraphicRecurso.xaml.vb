@@ -34,12 +34,13 @@ Partial Public Class CtrlGraphicRecurso
         dp = TryCast(hta.SelectedObject, DataPointSpecial)
 
         If Not dp Is Nothing Then
-            Dim frm As New FrmDetalleRecurso
+            Using frm As New FrmDetalleRecurso
             frm.IDRecurso = dp.IDRecurso
             ' The whole occupancy table is passed; the detail window filters it by IDRecurso
             ' itself.
             frm.Ocupacion = MDataOcupacion
             frm.ShowDialog()
+            End Using
         End If
 
         ' Marked handled on every double-click, hit or miss, so the chart's own double-click
