@@ -262,7 +262,7 @@ Public Class CtrlMgrGraphic
     End Function
 
     Private Function AbrirForm() As Boolean
-        Dim frm As New FrmConfigGraficos
+        Using frm As New FrmConfigGraficos
         ' A panel with no chart yet opens the dialog without preloaded data.
         If Not MOptionsSource.GrpInfo Is Nothing Then
             frm.DatosGrafico = MOptionsSource.GrpInfo
@@ -298,6 +298,7 @@ Public Class CtrlMgrGraphic
         Else
             Return False
         End If
+        End Using
 
     End Function
 
