@@ -113,17 +113,17 @@ Public Class CtrlMgrGrid
         For Ind As Integer = 1 To 25
             If StrOptions.IndexOf("<Field" & Ind & ">") <> -1 Then
                 ReDim Preserve StrFields(Contador)
-                StrFields(Contador) = StrOptions.Substring(StrOptions.IndexOf("<Field" & Ind & ">") + 8, StrOptions.IndexOf("</Field" & Ind & ">") - (StrOptions.IndexOf("<Field" & Ind & ">") + 8))
+                StrFields(Contador) = StrOptions.Substring(StrOptions.IndexOf("<Field" & Ind & ">") + ("<Field" & Ind & ">").Length, StrOptions.IndexOf("</Field" & Ind & ">") - (StrOptions.IndexOf("<Field" & Ind & ">") + ("<Field" & Ind & ">").Length))
                 Contador += 1
             End If
             If StrOptions.IndexOf("<Order" & Ind & ">") <> -1 Then
                 ReDim Preserve StrOrders(ContadorOrder)
-                StrOrders(ContadorOrder) = StrOptions.Substring(StrOptions.IndexOf("<Order" & Ind & ">") + 8, StrOptions.IndexOf("</Order" & Ind & ">") - (StrOptions.IndexOf("<Order" & Ind & ">") + 8))
+                StrOrders(ContadorOrder) = StrOptions.Substring(StrOptions.IndexOf("<Order" & Ind & ">") + ("<Order" & Ind & ">").Length, StrOptions.IndexOf("</Order" & Ind & ">") - (StrOptions.IndexOf("<Order" & Ind & ">") + ("<Order" & Ind & ">").Length))
                 ContadorOrder += 1
             End If
             If StrOptions.IndexOf("<TypeOrder" & Ind & ">") <> -1 Then
                 ReDim Preserve StrTypeOrder(ContadorTypeOrder)
-                StrTypeOrder(ContadorTypeOrder) = StrOptions.Substring(StrOptions.IndexOf("<TypeOrder" & Ind & ">") + 12, StrOptions.IndexOf("</TypeOrder" & Ind & ">") - (StrOptions.IndexOf("<TypeOrder" & Ind & ">") + 12))
+                StrTypeOrder(ContadorTypeOrder) = StrOptions.Substring(StrOptions.IndexOf("<TypeOrder" & Ind & ">") + ("<TypeOrder" & Ind & ">").Length, StrOptions.IndexOf("</TypeOrder" & Ind & ">") - (StrOptions.IndexOf("<TypeOrder" & Ind & ">") + ("<TypeOrder" & Ind & ">").Length))
                 ContadorTypeOrder += 1
             End If
         Next
@@ -205,7 +205,7 @@ Public Class CtrlMgrGrid
     ''' the function then ends without a Return.
     ''' </summary>
     Private Function AbrirForm() As Boolean
-        Dim FrmConGrid As New FrmConfigGrids
+        Using FrmConGrid As New FrmConfigGrids
         Dim DtOrigen As DataTable
 
         ' The dialog is prefilled only when fields are already configured. Otherwise it opens
@@ -274,6 +274,7 @@ Public Class CtrlMgrGrid
         Else
             Return False
         End If
+        End Using
 
     End Function
 
