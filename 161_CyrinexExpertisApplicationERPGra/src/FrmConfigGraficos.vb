@@ -252,7 +252,7 @@ Public Class FrmConfigGraficos
             If Me.MGrpInfo.Entidad <> Me.CmbEntidad.Value Then
                 Me.MUpdate = True
             End If
-            If Me.MGrpInfo.TipoAreaGrafico <> Me.CmbArea.Value Then
+            If Not (Me.MGrpInfo.TipoAreaGrafico = -1 AndAlso [Global].Length(Me.CmbArea.Value) = 0) AndAlso Me.MGrpInfo.TipoAreaGrafico <> Me.CmbArea.Value Then
                 Me.MUpdate = True
             End If
             If Me.MGrpInfo.IDGrafico <> Me.CmbSentencia.Value Then
