@@ -373,7 +373,7 @@ Public Class FrmConfigGrids
                 If Me.ChkCampos.CheckedItems.Count = 0 Then
                     ReDim Me.MStrCampos(0)
                 Else
-                    ReDim Preserve Me.MStrCampos(Me.ChkCampos.CheckedItems.Count + 1)
+                    ReDim Preserve Me.MStrCampos(Me.ChkCampos.CheckedItems.Count)
                 End If
                 Me.MStrCampos(Me.MStrCampos.Length - 1) = Me.ChkCampos.Items(e.Index)
             End If
@@ -388,7 +388,11 @@ Public Class FrmConfigGrids
                 DtOrders.AcceptChanges()
                 If Not Me.MBlnLoad Then
                     Me.GrdOrders.DataSource = DtOrders
-                    ReDim Preserve Me.MStrCampos(Me.ChkCampos.CheckedItems.Count - 1)
+                    Dim Pos As Integer = Array.IndexOf(Me.MStrCampos, CStr(Me.ChkCampos.Items(e.Index)))
+                    If Pos >= 0 Then
+                        Array.Copy(Me.MStrCampos, Pos + 1, Me.MStrCampos, Pos, Me.MStrCampos.Length - Pos - 1)
+                    End If
+                    ReDim Preserve Me.MStrCampos(Me.ChkCampos.CheckedItems.Count - 2)
                 End If
             End If
 
