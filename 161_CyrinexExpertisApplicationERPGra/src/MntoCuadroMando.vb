@@ -76,6 +76,7 @@ Public Class MntoCuadroMando
             ' DragEventArgs gives screen coordinates, so the point is converted to the table's
             ' client area before it is matched against column widths and row heights.
             Dim Pos As Point = Me.TableMain.PointToClient(New Point(e.X, e.Y))
+            Pos.Offset(-Me.TableMain.AutoScrollPosition.X, -Me.TableMain.AutoScrollPosition.Y)
             Dim Accum As Integer = 0
             Dim AccumRow As Integer = 0
             Dim Col As Integer = 0
@@ -420,7 +421,9 @@ Public Class MntoCuadroMando
     ''' and moves Any or Deleted to Modified, while Added stays Added.
     ''' </summary>
     Public Sub BorrarControl(ByVal Col As Integer, ByVal Row As Integer)
-        Me.TableMain.Controls.RemoveAt(Me.TableMain.Controls.GetChildIndex(Me.TableMain.GetControlFromPosition(Col, Row)))
+        Dim CtrlBorrado As Control = Me.TableMain.GetControlFromPosition(Col, Row)
+        Me.TableMain.Controls.RemoveAt(Me.TableMain.Controls.GetChildIndex(CtrlBorrado))
+        Me.BeginInvoke(New MethodInvoker(AddressOf CtrlBorrado.Dispose))
         If (Me.MRecordSate = Engine.UI.RecordsState.Any OrElse Me.MRecordSate = Engine.UI.RecordsState.Deleted) Then
             Me.MRecordSate = Engine.UI.RecordsState.Modified
         End If
@@ -869,9 +872,8 @@ Public Class MntoCuadroMando
     Private Sub AccionCargarConfig(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs)
         MBlnCambiandoConfig = True
         For Each cmd As Janus.Windows.UI.CommandBars.UICommand In Me.CmdListConfig.Commands
-            ' The clicked entry becomes checked only if it was not checked before. Every other
-            ' entry is unchecked.
-            If Not e.Command.IsChecked AndAlso cmd.Tag = e.Command.Tag Then
+            ' The loaded entry becomes checked. Every other entry is unchecked.
+            If cmd.Tag = e.Command.Tag Then
                 cmd.IsChecked = True
             Else
                 cmd.IsChecked = False
@@ -889,7 +891,12 @@ Public Class MntoCuadroMando
 
         ' If no row matches the ID, the current table and grid size are left unchanged.
         If Me.DrConfig.Length() > 0 Then
+            Dim CtrlsAnteriores(Me.TableMain.Controls.Count - 1) As Control
+            Me.TableMain.Controls.CopyTo(CtrlsAnteriores, 0)
             Me.TableMain.Controls.Clear()
+            For Each CtrlAnterior As Control In CtrlsAnteriores
+                CtrlAnterior.Dispose()
+            Next
 
             Me.NumCols.Value = Me.DrConfig(0)("Cols")
             Me.NumRows.Value = Me.DrConfig(0)("Rows")
@@ -1214,6 +1221,7 @@ Public Class MntoCuadroMando
             Next
             MBlNFiltros = False
         End If
+        FrmFiltros.Dispose()
     End Sub
 #End Region
 
