@@ -72,7 +72,7 @@ Public Class CtrlGraficoRecurso
         ' 45 and R2 20 give R1 75 and R2 20.
         For Each DR In MData.Select
             If IDRecurso <> DR("IDRecurso") Then
-                DtFind = MData.Select("IDRecurso = '" & DR("IDRecurso") & "'")
+                DtFind = MData.Select("IDRecurso = '" & Convert.ToString(DR("IDRecurso")).Replace("'", "''") & "'")
 
                 If DtFind.Length > 0 Then
                     RowAux = MDataGraphic.NewRow
