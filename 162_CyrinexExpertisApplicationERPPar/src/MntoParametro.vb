@@ -404,6 +404,7 @@ Public Class MntoParametro
                     Me.Grid.Columns("Valor").EditType = Janus.Windows.GridEX.EditType.TextBox
                     ' The lookup searches the chosen Entidad and returns its CampoEntidad.
                     oBAS = New Engine.UI.AdvSearchColumn("Valor", Me.Grid.GetValue("Entidad").ToString(), e.Value.ToString())
+                    Me.QuitarBusqAvanzadaValor()
                     Me.Grid.AdvSearchColumns.Add(oBAS)
                 Else
                     Me.QuitarBusqAvanzadaValor()
