@@ -163,10 +163,11 @@ Public Class MntoCategorias
 
         Me.mNivelMaximo = 0
 
+        ' Borramos todos los nodos
+        Me.treeCategorias.Nodes.Clear()
+
         If Not Me.mdtCategorias Is Nothing AndAlso Me.mdtCategorias.Rows.Count > 0 Then
 
-            ' Borramos todos los nodos
-            Me.treeCategorias.Nodes.Clear()
             ' The tree is hidden while it is rebuilt and shown again at the end, in both branches.
             Me.treeCategorias.Visible = False
 
