@@ -61,6 +61,7 @@ Public Class EtiRecepcion
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenReport(Rpt)
                 Me.Grid.Refresh()
             End If
+            frm.Dispose()
 
         End If
     End Sub
@@ -81,6 +82,7 @@ Public Class EtiRecepcion
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenReport(Rpt)
                 Me.Grid.Refresh()
             End If
+            frm.Dispose()
         End If
     End Sub
 
@@ -102,6 +104,7 @@ Public Class EtiRecepcion
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenReport(Rpt)
                 Me.Grid.Refresh()
             End If
+            frm.Dispose()
         End If
     End Sub
 
@@ -123,6 +126,7 @@ Public Class EtiRecepcion
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenReport(Rpt)
                 Me.Grid.Refresh()
             End If
+            frm.Dispose()
         End If
     End Sub
 
