@@ -82,16 +82,16 @@ Public Class CIControl
 
     Public Sub AddColumn(ByVal Col As Column)
         If Col Is Nothing Then Exit Sub
+        If Len(Col.Key) <> 0 Then
+            ' A duplicate key makes Hashtable.Add throw before the column is appended. An empty
+            ' key leaves the column reachable only by index.
+            htColumns.Add(Col.Key, Col)
+        End If
         ReDim Preserve Me.Columns(Me.Columns.Length)
         ' Index is the position in Columns. AddItem and the paint lookup depend on that match.
         Col.mIndex = Me.Columns.Length - 1
         Me.Columns(Me.Columns.Length - 1) = Col
         If Me.CanPaint Then Me.Refresh()
-        If Len(Col.Key) <> 0 Then
-            ' A duplicate key makes Hashtable.Add throw after the column has already been
-            ' appended. An empty key leaves the column reachable only by index.
-            htColumns.Add(Col.Key, Col)
-        End If
     End Sub
 
     Public Sub AddRow(ByVal Row As Row)
@@ -187,7 +187,7 @@ Public Class CIControl
         maxR = (Me.DetailPanel.Height - Me.DetailPanel.AutoScrollPosition.Y) \ Me.RowHeight
         If maxR > UBound(Me.Rows) Then maxR = UBound(Me.Rows)
 
-        If sender Is Me.DetailPanel Then
+        If sender Is Me.DetailPanel AndAlso dvItems IsNot Nothing Then
             Dim brush As New SolidBrush(Color.Black)
             Dim detailBrush As New SolidBrush(Color.White)
             Dim descCol, idxItm As Integer
@@ -223,6 +223,7 @@ Public Class CIControl
                             Dim sf As New StringFormat
                             sf.Alignment = StringAlignment.Center
                             e.Graphics.DrawString(itm.Text.ToString, Me.Font, brush, rf, sf)
+                            sf.Dispose()
 
                             ' The icon is an index into ImgListSat, and -1 means none.
                             If itm.Icon <> -1 Then
@@ -234,6 +235,8 @@ Public Class CIControl
                 Next
             Next
 
+            brush.Dispose()
+            detailBrush.Dispose()
             ' The headers are repainted from the detail paint so they follow its scroll position.
             Me.TopPanel.Refresh()
             Me.LeftPanel.Refresh()
@@ -264,6 +267,8 @@ Public Class CIControl
                 End If
                 e.Graphics.DrawString(C.Text, Me.Font, brush, New RectangleF(rc.X, rc.Y, rc.Width, rc.Height))
             Next
+            bgBrush.Dispose()
+            brush.Dispose()
 
 
         ElseIf sender Is Me.LeftPanel Then
@@ -290,10 +295,13 @@ Public Class CIControl
                 Dim sf As New StringFormat
                 sf.Alignment = StringAlignment.Far
                 e.Graphics.DrawString(R.Text, Me.Font, brush, rf, sf)
+                sf.Dispose()
                 ' Every row icon is drawn, so R.Icon must be a valid index into ImgListCent. Per
                 ' the legend, 0 is critical, 1 programmable and 2 not programmable.
                 e.Graphics.DrawImage(ImgListCent.Images(R.Icon), rf.X, rf.Y, 16, 16)
             Next
+            bgBrush.Dispose()
+            brush.Dispose()
 
         End If
         ' The scroll area is recomputed on every paint so it follows added rows and columns and
@@ -371,6 +379,7 @@ Public Class CIControl
 
                 'Pintar linea
                 g.DrawLine(Pens.Gray, 0, e.Y, Me.Width, e.Y)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -436,6 +445,7 @@ Public Class CIControl
 
                 'Pintar linea
                 g.DrawLine(Pens.Gray, e.X, 0, e.X, Me.Height)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -471,6 +481,7 @@ Public Class CIControl
     Private Sub CreateView()
         ' The sort order "c, r, l" is what lets dvItems.Find take a {column, row, level} key, and
         ' the key values must come in that same order.
+        If Me.dvItems IsNot Nothing Then Me.dvItems.Dispose()
         Me.dvItems = New DataView(Me.dtItems, Nothing, "c, r, l", DataViewRowState.CurrentRows)
     End Sub
 
