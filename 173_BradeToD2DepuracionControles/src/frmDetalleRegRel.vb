@@ -213,7 +213,7 @@ Friend NotInheritable Class frmDetalleRegRel
                     esTxtLibre = campoFormul IsNot Nothing AndAlso campoFormul.DiccioCount <> 0
 
                     If vcActF.VCTipus = EVCTipus.Numero AndAlso Not esTxtLibre AndAlso vcActF.ValStr <> String.Empty Then
-                        filaRclaves.Valor = Importes.Importes.Importe2StringVisualizacion(vcActF.Valor, campoFormul.VCampExprProp.NulSiZero)
+                        filaRclaves.Valor = Importes.Importes.Importe2StringVisualizacion(vcActF.Valor, If(campoFormul IsNot Nothing, campoFormul.VCampExprProp.NulSiZero, vcActF.NulSiZero))
                     Else
                         filaRclaves.Valor = vcActF.ValStr
                     End If
