@@ -265,6 +265,7 @@ Public Class usrDepuracion
 			panelAltura = splitContenidor.SplitterDistance
 			btnMinimitzarDepuracio.Text = chrMinimitzar
 		Else
+			bDepuracionMaximizada = False
 			MaximizarDepuracion(False)
 			btnMinimitzarDepuracio.Text = chrMaximitzar
 		End If
@@ -341,7 +342,7 @@ Public Class usrDepuracion
 				cambiarDeCampo = True
 			End If
 		Else
-			metodoClaveModificada(codigoCampo, valor)
+			If metodoClaveModificada IsNot Nothing Then metodoClaveModificada(codigoCampo, valor)
 			If metodoPasoReglasCoherencia IsNot Nothing Then metodoPasoReglasCoherencia()
 			cambiarDeCampo = True
 		End If
