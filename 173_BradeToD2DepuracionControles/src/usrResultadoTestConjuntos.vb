@@ -54,12 +54,21 @@ Friend NotInheritable Class usrResultadoTestConjuntos
     Me.metodoEjectuaTest = metodoEjecutaTest
     Me.btnEjecutarTest.Enabled = _modificable
     Me.btnDetalleValidacion.Enabled = _modificable
+    ' Clearing here leaves no tabs, so the next RefrescarResultadoTest builds them all again from
+    ' the current results.
+    For iPagina As Integer = Me.tabCtl.TabPages.Count - 1 To 0 Step -1
+      Dim tpAnterior As TabPage = Me.tabCtl.TabPages(iPagina)
+      For Each oControl As Control In tpAnterior.Controls
+        If TypeOf oControl Is usrResultadoTestReglas Then
+          RemoveHandler CType(oControl, usrResultadoTestReglas).RefrescarResultadoTestEv, AddressOf Me.RefrescarResultadoTestEvento
+        End If
+      Next
+      tpAnterior.Dispose()
+    Next
+    Me.tabCtl.TabPages.Clear()
     If pasarReglas Then
       EjecutarTestConjuntos()
     End If
-    ' Clearing here leaves no tabs, so the next RefrescarResultadoTest builds them all again from
-    ' the current results.
-    Me.tabCtl.TabPages.Clear()
   End Sub
 
   Public Sub CambioTrimestre(ByVal numTrimestre As Integer)
