@@ -291,9 +291,10 @@ Public Class CIRecuperarDatos
             dta.SelectCommand = cmd
             dta.Fill(dts)
         Catch ex As Exception
+            Throw
         Finally
-            ' If the query fails, dts has no tables and the function returns Nothing, which the
-            ' caller reports as "no data".
+            ' If the query fails, the connection is closed and the error is passed on to the
+            ' caller.
             MyConnection.Close()
         End Try
 
