@@ -27,15 +27,16 @@ Public Class MntoTablasMigracion
 
         If Length(Me.cbxTabla.Value) > 0 Then
 
-            Dim frmAddCampos As New frmAddCampos
-            frmAddCampos.Tabla = CType(Me.cbxTabla.Value, String)
-            frmAddCampos.Entidad = Me.txtEntidad.Text
-            frmAddCampos.Campos = CType(Me.GridCampos.DataSource, DataTable)
+            Using frmAddCampos As New frmAddCampos
+                frmAddCampos.Tabla = CType(Me.cbxTabla.Value, String)
+                frmAddCampos.Entidad = Me.txtEntidad.Text
+                frmAddCampos.Campos = CType(Me.GridCampos.DataSource, DataTable)
 
-            ' The grid is requeried only when the dialog returns OK, so added fields show up.
-            If frmAddCampos.ShowDialog = DialogResult.OK Then
-                Me.RequeryData()
-            End If
+                ' The grid is requeried only when the dialog returns OK, so added fields show up.
+                If frmAddCampos.ShowDialog = DialogResult.OK Then
+                    Me.RequeryData()
+                End If
+            End Using
         End If
     End Sub
 
