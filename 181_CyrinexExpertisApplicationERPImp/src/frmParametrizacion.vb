@@ -31,14 +31,16 @@ Public Class frmParametrizacion
 
     Private Sub cmbSelPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSelPath.Click
 
-        Me.FolderBrowserDialog1.ShowDialog()
-        Me.txtPath.Text = Me.FolderBrowserDialog1.SelectedPath
+        If Me.FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.txtPath.Text = Me.FolderBrowserDialog1.SelectedPath
+        End If
 
     End Sub
 
     ''' <summary>
     ''' Returns False only when the user declines to create a missing folder. Otherwise the folder
-    ''' exists, the file has been copied and it returns True.
+    ''' exists, the file is in it (a copy already there, which may hold the user's data, is kept)
+    ''' and it returns True.
     ''' </summary>
     Private Function ValidarPath(ByVal Path As String) As Boolean
 
@@ -79,7 +81,7 @@ Public Class frmParametrizacion
                 miruta = Path
             End If
             miruta = miruta + Me.mNombreFichero
-            File.Copy(ExpertisApp.Path + "\" + Me.mNombreFichero, miruta)
+            If Not File.Exists(miruta) Then File.Copy(ExpertisApp.Path + "\" + Me.mNombreFichero, miruta)
 
             Return True
 
