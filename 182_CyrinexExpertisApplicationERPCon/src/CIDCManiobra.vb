@@ -92,9 +92,9 @@ Public Class CIDCManiobra
         End If
         Dim Datos As DatosEjercicio
         Datos = New DatosEjercicio
-        ExecuteTask(Of String)(AddressOf ConsolidaDCManiobra.BorrarManiobra, Datos.IDEjercioOrigen)
         Datos.IDEjercioDestino = cbxEjercicio.Text
         Datos.IDEjercioOrigen = cbxEjercicioOrigen.Text
+        ExecuteTask(Of String)(AddressOf ConsolidaDCManiobra.BorrarManiobra, Datos.IDEjercioOrigen)
         If mADDDiario Then
             Dim Periodo As Integer
             ' A non-zero period limits the import to entries after that closed month.
@@ -153,23 +153,23 @@ Public Class CIDCManiobra
             Dim stCnn As String = String.Empty
             Dim fic As FileInfo
             fic = New FileInfo(FicheroExcel)
-            ' The comparison is case-sensitive; only these two exact extensions get a provider.
-            If fic.Extension = ".xls" Then
+            ' The comparison ignores case; only these two extensions get a provider.
+            If String.Equals(fic.Extension, ".xls", StringComparison.OrdinalIgnoreCase) Then
                 ' Jet 4.0 reads only the older .xls format; .xlsx needs the ACE provider.
                 stCnn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FicheroExcel & ";Extended Properties=Excel 8.0;"
-            ElseIf fic.Extension = ".xlsx" Then
+            ElseIf String.Equals(fic.Extension, ".xlsx", StringComparison.OrdinalIgnoreCase) Then
                 stCnn = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & FicheroExcel & ";Extended Properties=Excel 12.0 Xml;"
             End If
 
             Dim cn As OleDbConnection
             cn = New OleDbConnection(stCnn)
-            cn.Open()
             Dim ds As DataSet
             ds = New DataSet()
 
 
             Try
 
+                cn.Open()
                 ' The sheet must be named tbConsolidaDCManiobra; the trailing $ addresses a
                 ' worksheet in Jet/ACE SQL.
                 Dim cmd As OleDbCommand = New OleDbCommand("SELECT * FROM [tbConsolidaDCManiobra$]", cn)
