@@ -43,7 +43,7 @@ Public Class MntoConsolidaEjercicio
         ' Acts only on a selected row with a non-empty IDEjercicio; otherwise the action does
         ' nothing.
         If Grid.RowCount > 0 AndAlso Length(Grid.Value("IDEjercicio")) > 0 AndAlso Length(Grid.Value("IDEjercicio")) > 0 Then
-            Dim frm As New frmAplicarCambio()
+            Using frm As New frmAplicarCambio()
             frm.IDEjercicio = CType(Grid.Value("IDEjercicio"), String)
             ' Cancelling the dialog leaves the journal untouched and skips the requery.
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -52,6 +52,7 @@ Public Class MntoConsolidaEjercicio
                 Me.Requery.InvokeOnClick()
 
             End If
+            End Using
 
         End If
 
