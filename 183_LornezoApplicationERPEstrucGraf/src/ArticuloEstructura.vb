@@ -358,7 +358,9 @@ Public Class ArticuloEstructura
         lngAreaWidth = Me.PaintPnl.ClientRectangle.Width - lngMargin * 2
         For Each lblaux In Me.aLabels
             Me.PaintPnl.Controls.Remove(lblaux)
+            lblaux.Dispose()
         Next
+        ReDim aLabels(-1)
         Me.aLines.Clear()
         Me.aText.Clear()
 
@@ -459,6 +461,7 @@ Public Class ArticuloEstructura
         For Each PT In Me.aText
             g.DrawString(PT.Text, Me.PaintPnl.Font, Brushes.Black, PT.p)
         Next
+        p.Dispose()
     End Sub
 
     Partial Private Structure Line
