@@ -177,7 +177,6 @@ Public Class seguimiento
                 If rowsCount > 28433 Then
                     Exit For
                 End If
-                isNewNodeAlb = False
                 ' Concatenating String.Empty turns DBNull into "". Rows with no NFactura are
                 ' skipped entirely, including their delivery notes and lines.
                 If Length(drE("NFactura") & String.Empty) > 0 Then
@@ -212,6 +211,7 @@ Public Class seguimiento
                             NodeAlb = Nothing
                             NodeAlb = New TreeNode
                             isNewNodePed = True
+                            isNewNodeAlb = False
                             nDocAlbaran = drE("IDAlbaran")
                             If Me.cv = "compra" Then
                                 NodeAlb.Text = "Albarán: " & drE("NAlbaran") & Space(3) & _
@@ -242,6 +242,7 @@ Public Class seguimiento
                             If (drE("IDLineaPedido") <> nDocLineaPedido) OrElse (isNewNodePed = True) Then
                                 NodePed = Nothing
                                 NodePed = New TreeNode
+                                isNewNodePed = True
                                 nDocLineaPedido = drE("IDLineaPedido")
                                 NodePed.Text = "Pedido: " & drE("NPedido") & Space(3) & _
                                 "Fecha: " & drE("FechaPedido") & Space(3) & _
@@ -257,8 +258,9 @@ Public Class seguimiento
                                 NodePed.Tag = "IdPedido=" & drE("IdPedido")
                                 TvSeg.Nodes(NodeFac.Index).Nodes(NodeAlb.Index).Nodes.Add(NodePed)
                             End If
-                            ' A project node is created for every row that reaches this point,
-                            ' not only when the order line changes.
+                            ' Project, offer and request nodes are created only when a new
+                            ' order-line node was created for this row.
+                            If isNewNodePed = True Then
                             NodeObra = New TreeNode
                             If IsDBNull(drE("Obra")) = False Then
                                 NodeObra.Text = "Obra: " & drE("Obra") & Space(3) & _
@@ -310,6 +312,7 @@ Public Class seguimiento
                                 Else
                                     TvSeg.Nodes(NodeFac.Index).Nodes(NodeAlb.Index).Nodes.Add(NodeSolicitud)
                                 End If
+                            End If
                             End If
                         End If 'fin de Not Isdbnull(drE("IDLineaPedido"))
                     End If 'fin de not isdbnull drE("IdAlbaran")
