@@ -101,7 +101,10 @@ Public Class CISaldoLeasing
         NtbDiferenciaMenor.Value = Nothing
         ClbFecha.TextBox.Clear()
         ' Restores the default year so the next query passes the year check.
-        If [Global].Length(StrEjerActual) > 0 Then AdvEjercicio.Text = StrEjerActual & ";"
+        If [Global].Length(StrEjerActual) > 0 Then
+            AdvEjercicio.Text = StrEjerActual & ";"
+            AdvEjercicio.Value = StrEjerActual & ";"
+        End If
     End Sub
 #End Region
 
