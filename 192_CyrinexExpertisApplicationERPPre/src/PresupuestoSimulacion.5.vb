@@ -276,7 +276,7 @@ Partial Public Class PresupuestoSimulacion
             End If
         End If
 
-        Me.cmbContacto.Enabled = (Length(Me.advIDCliente.Value) = 0)
+        Me.cmbContacto.Enabled = (Length(Entity) > 0)
         ' The contact combo is disabled when neither a client nor a company is set. Its data
         ' source is reloaded on every validation of either field.
         Me.cbxIDPersona.Enabled = (Length(Entity) > 0)
