@@ -42,6 +42,7 @@ Public Class frmNuevo
         EnableControlsRelTipo()
         fwiArticulo.Text = Nothing
         fwiArticulo.Value = Nothing
+        mlngIDPresupuesto = 0
         lblcfwiArticulo.Text = Nothing
         fwiDestino.Text = Nothing
         fwiRuta.Value = Nothing
