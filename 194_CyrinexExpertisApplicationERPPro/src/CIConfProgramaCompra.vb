@@ -88,10 +88,10 @@ Public Class CIConfProgramaCompra
         ExpertisApp.GenerateMessage("No es posible generar pedidos a partir de las líneas de programa seleccionadas. Compruebe el estado de confirmación de las mismas, y el estado Activo del programa al que pertenecen.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
       Else
         Cursor.Current = Cursors.WaitCursor
-        ' Starts empty (upper bound -1). Each pass grows the array by one, so three checked rows
+        ' Starts empty (upper bound -1). Each pass grows the array by one, so three filtered rows
         ' give Length 3.
         Dim aDatosProgramaCompra(-1) As DataProgramaCompra
-        For Each dr As DataRow In drRecords.Rows
+        For Each dr As DataRowView In dv
           ' A null FechaConfirmacion is passed as Date.MinValue.
           Dim dpc As New DataProgramaCompra(dr("IDLineaPrograma"), dr("Cantidad"), dr("QConfirmada"), CDate(Expertis.Engine.Global.Nz(dr("FechaConfirmacion"), Date.MinValue)))
           ReDim Preserve aDatosProgramaCompra(aDatosProgramaCompra.Length)
