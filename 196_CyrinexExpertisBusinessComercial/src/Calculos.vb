@@ -48,11 +48,11 @@ Public Class Calculos
                         data.Current("Precio") = dValorCompra.Precio
                         data.Current("UDValoracion") = dValorCompra.UDValoracion
                         data.Current("IDMoneda") = dValorCompra.IDMoneda
+                        ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf AplicarFactorConversionVenta, data, services)
                     End If
                     ' Unit conversion runs before the currency change, so the exchange applies to
-                    ' the price already in the sale unit. Both run even when the tariff price was
-                    ' not positive, and then act on the price already on the line.
-                    ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf AplicarFactorConversionVenta, data, services)
+                    ' the price already in the sale unit. The currency change runs even when the
+                    ' tariff price was not positive, and then acts on the price already on the line.
                     ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf AplicarCambioMoneda, data, services)
                     '-1898- cargar dtos
                     data.Current("Dto1") = dValorCompra.Dto1
@@ -145,10 +145,9 @@ Public Class Calculos
             ' Taken before GetUDCostesProveedor, which rewrites CosteUnitario.
             data.Current("CosteUdInterna") = data.Current("CosteUnitario")
             ProcessServer.ExecuteTask(Of BusinessRuleData)(AddressOf GetUDCostesProveedor, data, services)
-            ' These two fields are replaced by Precio after the call. ImpCosteOferta, which
-            ' GetUDCostesProveedor may have set, still reflects the cost computed there.
-            data.Current("CosteUnitario") = data.Current("Precio")
-            data.Current("CosteProveedor") = data.Current("Precio")
+            ' The supplier cost takes the unit cost computed there. ImpCosteOferta, which
+            ' GetUDCostesProveedor may have set, also reflects that cost.
+            data.Current("CosteProveedor") = data.Current("CosteUnitario")
         End If
     End Sub
     ''' <summary>
@@ -209,8 +208,8 @@ Public Class Calculos
                         'ahora hay q convertir el precio del último movimiento de a la monunidad;especial si corresponde
                         data.Current("CosteUnitario") = h("PrecioA") * FactorConversionArt
                     Else
-                        ' The standard price is taken without applying the unit factor.
-                        data.Current("CosteUnitario") = Articulo.PrecioEstandarA
+                        ' The standard price is converted with the same unit factor.
+                        data.Current("CosteUnitario") = Articulo.PrecioEstandarA * FactorConversionArt
                     End If
                     data.Current("ImpCosteOferta") = data.Current("QEstimadaConsumo") * data.Current("CosteUnitario")
                 End If
@@ -276,6 +275,7 @@ Public Class Calculos
             ProcessServer.ExecuteTask(Of datosAplicarMargen)(AddressOf AplicarMargen, dato, services)
             ' When AplicarMargen sets Cancel, the price on the line is left as it was.
             If Not dato.Cancel Then
+                data.Precio = dato.Venta
                 data.Current("Precio") = dato.Venta
             End If
         End If
@@ -322,6 +322,8 @@ Public Class Calculos
         Dim afDtoComp As datosAplicarDtos
         If data.Precio = 0 Then
             Dim dat As New datosCalculoPrecioVenta(data.Current)
+            ' The price is that of one valuation unit, not of the line's quantity.
+            dat.Cantidad = dat.UDValoracion
             ProcessServer.ExecuteTask(Of datosCalculoPrecioVenta)(AddressOf CalcularPrecioVenta, dat, services)
             data.Precio = Nz(dat.Precio, 0)
         End If
