@@ -143,14 +143,13 @@ Public Class General
                 Dim qol As New OfertaComercialDetallePrecio
 
                 ' Removes the customer's current quantity breaks for every article on the
-                ' offer, including lines not flagged for update. The breaks are then rebuilt
+                ' offer whose line is flagged for update and still pending. The breaks are then rebuilt
                 ' below from the offer's price lines.
                 For Each drA As DataRow In dtAla.Rows
-                    ' Find needs the view sorted on IDArticulo; the row filter is applied only
+                    ' FindRows needs the view sorted on IDArticulo; the row filter is applied only
                     ' afterwards.
                     dv.Sort = "IDArticulo"
-                    Dim fila As Integer = dv.Find(drA("IDArticulo"))
-                    If fila >= 0 Then drA.Delete()
+                    If dv.FindRows(drA("IDArticulo")).Any(Function(v) v.Row("ActualizarCliente") AndAlso v.Row("EstadoCliente") = enumocdEstadoCliente.SinActualizar) Then drA.Delete()
                 Next
 
                 dv.RowFilter = New IsNullFilterItem("IDArticulo", False).Compose(New AdoFilterComposer)
