@@ -95,8 +95,10 @@ If Length(data("IDConcepto")) = 0 Then ApplicationService.GenerateError("El Conc
 
     End Sub
 <Task()> Public Shared Sub ValidarClaveDuplicada(ByVal data As DataRow, ByVal services As ServiceProvider)
-        ' The duplicate key is checked only on insert. The pair checked is offer plus concept.
-        If data.RowState = DataRowState.Added Then
+        ' The duplicate key is checked on insert and when the concept of a stored line changes.
+        ' The pair checked is offer plus concept.
+        If data.RowState = DataRowState.Added _
+        OrElse (data.RowState = DataRowState.Modified AndAlso data("IDConcepto") <> data("IDConcepto", DataRowVersion.Original)) Then
             Dim dt As DataTable
             Dim f As New Filter
             f.Add(New NumberFilterItem("IDOfertaComercial", data("IDOfertaComercial")))
