@@ -1000,10 +1000,10 @@ Partial Public Class OfertaComercialDetalle
                     ' resulting PVPA.
                     entEst.ApplyBusinessRule("PorcentajeBeneficio", Data.dblMargen, dt.Rows(0))
                     entEst.Update(dt)
-                End If
 
-                ' Actualizar Precio Final
-                Fila = New OfertaComercialDetalle().ApplyBusinessRule("Precio", dt.Rows(0)("PVPA"), Fila)
+                    ' Actualizar Precio Final
+                    Fila = New OfertaComercialDetalle().ApplyBusinessRule("Precio", dt.Rows(0)("PVPA"), Fila)
+                End If
             Next
         End If
         Return Data.dt
@@ -1074,10 +1074,10 @@ Partial Public Class OfertaComercialDetalle
                     ' then takes the resulting PVPA.
                     entEst.ApplyBusinessRule("PorcentajeExt", Data.dblMargenSub, dt.Rows(0))
                     entEst.Update(dt)
-                End If
 
-                ' Actualizar Precio Final de la línea
-                Fila = New OfertaComercialDetalle().ApplyBusinessRule("Precio", dt.Rows(0)("PVPA"), Fila)
+                    ' Actualizar Precio Final de la línea
+                    Fila = New OfertaComercialDetalle().ApplyBusinessRule("Precio", dt.Rows(0)("PVPA"), Fila)
+                End If
             Next
         End If
         Return Data.dt
