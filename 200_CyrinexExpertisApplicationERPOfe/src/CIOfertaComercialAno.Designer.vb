@@ -235,14 +235,14 @@ Partial Class CIOfertaComercialAno
         'FwiTotalLineas
         '
         Me.FwiTotalLineas.Enabled = False
-        Me.FwiTotalLineas.Location = New System.Drawing.Point(568, 426)
+        Me.FwiTotalLineas.Location = New System.Drawing.Point(568, 43)
         Me.FwiTotalLineas.Name = "FwiTotalLineas"
         Me.FwiTotalLineas.Size = New System.Drawing.Size(114, 22)
         Me.FwiTotalLineas.TabIndex = 6
         '
         'lblFwiTotalLineas
         '
-        Me.lblFwiTotalLineas.Location = New System.Drawing.Point(568, 404)
+        Me.lblFwiTotalLineas.Location = New System.Drawing.Point(568, 19)
         Me.lblFwiTotalLineas.Name = "lblFwiTotalLineas"
         Me.lblFwiTotalLineas.Size = New System.Drawing.Size(114, 22)
         Me.lblFwiTotalLineas.TabIndex = 14
