@@ -38,7 +38,7 @@ Partial Public Class EstadoOferta
   ''' Rows flagged Sistema are kept and the user gets a warning instead.
   ''' </summary>
   Private Sub Grid_Deleting(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowActionCancelEventArgs) Handles Grid.DeletingRecord
-    If CBool(e.Row.Cells("Sistema").Value) Then
+    If CBool(Nz(e.Row.Cells("Sistema").Value, False)) Then
       ExpertisApp.GenerateMessage("No se permite la eliminación de un registro del sistema.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
       e.Cancel = True
     End If
