@@ -206,6 +206,7 @@ Partial Public Class MntoOfertas
 
             Dim frm As New LanzarPedidoVenta(info)
             If frm.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                frm.Dispose()
                 Exit Sub
             End If
 
@@ -252,7 +253,7 @@ Partial Public Class MntoOfertas
                     dtQry.DefaultView.Sort = "IdArticulo"
                     For Each sIDArticulo As String In aIDArticulos
                         Dim k As Integer = dtQry.DefaultView.Find(sIDArticulo)
-                        If k < 0 Then
+                        If k < 0 AndAlso dtArticulosWork.Select("IdArticulo = '" & sIDArticulo.Replace("'", "''") & "'").Length = 0 Then
                             Dim dr As DataRow = dtArticulosWork.NewRow
                             dr!IdArticulo = sIDArticulo
                             dtArticulosWork.Rows.Add(dr)
@@ -260,9 +261,11 @@ Partial Public Class MntoOfertas
                     Next
                 Else
                     For Each sIDArticulo As String In aIDArticulos
-                        Dim dr As DataRow = dtArticulosWork.NewRow
-                        dr!IdArticulo = sIDArticulo
-                        dtArticulosWork.Rows.Add(dr)
+                        If dtArticulosWork.Select("IdArticulo = '" & sIDArticulo.Replace("'", "''") & "'").Length = 0 Then
+                            Dim dr As DataRow = dtArticulosWork.NewRow
+                            dr!IdArticulo = sIDArticulo
+                            dtArticulosWork.Rows.Add(dr)
+                        End If
                     Next
                 End If
                 If dtArticulosWork.Rows.Count > 0 Then
@@ -274,6 +277,7 @@ Partial Public Class MntoOfertas
                         oArticulo.Update(frmArt.Origen)
                     Else
                         ExpertisApp.GenerateMessage("Proceso cancelado", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        frm.Dispose()
                         Exit Sub
                     End If
                 End If
@@ -292,7 +296,7 @@ Partial Public Class MntoOfertas
                             ' A route is created only when the parameters give a default
                             ' route. A structure at 282 needs both a default route and a
                             ' default structure.
-                            If Len(IDRuta) > 0 Then
+                            If Len(IDRuta) > 0 AndAlso Length(dRowGrxPresupuesto("idpresupuesto")) > 0 Then
 
                                 CrearRuta(dRowGrxPresupuesto("IdArticulo"), IDRuta, CType(dRowGrxPresupuesto("idpresupuesto"), Integer))
                             End If
@@ -302,7 +306,7 @@ Partial Public Class MntoOfertas
                         dtResultRutaEstructur = oEstructura.Filter(New StringFilterItem("IdArticulo", dRowGrxPresupuesto("IdArticulo")), Nothing, Nothing)
 
                         If dtResultRutaEstructur Is Nothing OrElse dtResultRutaEstructur.Rows.Count <= 0 Then
-                            If Len(IDRuta) > 0 And Len(IDEstructura) > 0 Then
+                            If Len(IDRuta) > 0 And Len(IDEstructura) > 0 AndAlso Length(dRowGrxPresupuesto("idpresupuesto")) > 0 Then
                                 CrearEstructura(dRowGrxPresupuesto("IdArticulo"), IDEstructura, IDRuta, CType(dRowGrxPresupuesto("idpresupuesto"), Integer))
                             End If
                         End If
@@ -313,6 +317,7 @@ Partial Public Class MntoOfertas
             Dim ofertas(0) As DataOfertaComercial
             ofertas(0) = New DataOfertaComercial(CurrentRow("IDOfertaComercial"), frm.PedidoCliente, frm.FechaEntrega)
             Dim DataProc As New DataPrcCrearPedidoOfertaComercial(ofertas, frm.IDContador, False)
+            frm.Dispose()
             Dim DataEng As New DataEngine
             Dim oLog As LogProcess = DataEng.RunProcess(GetType(PrcCrearPedidoVentaOfertaComercial), DataProc)
             CommonMembers.TratarLog(oLog, enumTipoDocumentoCreado.PedidoVenta, True, True, Nothing)
