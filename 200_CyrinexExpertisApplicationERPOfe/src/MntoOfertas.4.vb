@@ -21,7 +21,7 @@ Partial Public Class MntoOfertas
 #Region "Acciones Vistas"
 
     Protected Overridable Sub AccionEnviarMailOferta()
-        If Not RecordsState = UI.RecordsState.Creating OrElse CurrentRow Is Nothing Then Return
+        If RecordsState = UI.RecordsState.Creating OrElse CurrentRow Is Nothing Then Return
 
         Dim f As DataTable
         Dim objReport As Report

@@ -28,10 +28,10 @@
         StringAssert.Contains("{IOC.NumOferta} = 'OF-V200-1'", CStr(Imprimir(form, "IOC").RecordSelectionFormula))
     End Sub
 
-    ''' <summary>The new quote is exported for the mail dialog, selected by the quote (the dialog cancelled).</summary>
+    ''' <summary>The saved quote is exported for the mail dialog, selected by the quote (the dialog cancelled).</summary>
     <Test()> Public Sub ElCorreoDeLaOfertaLlevaLaOfertaExportada()
         Dim form As SimpleMnto = DirectCast(Ayudas.Abrir("OFERCON"), SimpleMnto)
-        Ayudas.SinMensajes(Sub() form.GetType().GetMethod("AddNewRecord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing))
+        Ayudas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {990201}))
         Dim fichero As String = IO.Path.Combine(ExpertisApp.Path, "RptOfertaComercial-" & CStr(form.CurrentRow("NumOferta")) & ".pdf")
         Dim exportado As String = Nothing
         Dim a As Cyrinex.Expertis.Engine.UI.Action = form.FormActions.OfType(Of Cyrinex.Expertis.Engine.UI.Action)().First(Function(x) x.ActionName = "Enviar Oferta por E-Mail")
