@@ -75,7 +75,9 @@ Public Class Ordenador
         ' Integer.MinValue marks the old value as unknown. It is kept only for edits of the
         ' ordering field on saved rows with a numeric initial value, and Reordenar reads it to
         ' swap positions.
-        Me.ValorAnterior = Integer.MinValue
+        If e.Column.Key = Me.CampoAOrdenar Then
+            Me.ValorAnterior = Integer.MinValue
+        End If
         If (e.Column.Key = Me.CampoAOrdenar AndAlso Me.Grid.GetRow.RowType = Janus.Windows.GridEX.RowType.Record) AndAlso IsNumeric(e.InitialValue) Then
             Me.ValorAnterior = CInt(e.InitialValue)
         End If
