@@ -80,6 +80,7 @@ Public Class ConsolidaFactInterEmpresa
                         Engine.DAL.AdminData.RollBackTx()
                         Engine.DAL.AdminData.SetCurrentConnection(BBDDConnection)
                         Engine.DAL.AdminData.CommitTx(True)
+                        Throw
                     End Try
                 Next
 
