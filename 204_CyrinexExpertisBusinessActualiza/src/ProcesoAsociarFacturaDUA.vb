@@ -53,7 +53,7 @@ Public Class ProcesoAsociarFacturaDUA
         Dim objDoc As New DocumentoFacturaCompra(data.IDFactura)
         objDoc.HeaderRow("IDFacturaDUA") = data.IDFacturaDUA
 
-        ' The linked declaration id is saved only inside this block, through the update below.
+        ' The payments are spread only inside this block; the linked declaration id is saved either way.
         If (Not objDoc.dtPagos Is Nothing AndAlso objDoc.dtPagos.Rows.Count > 0 _
             AndAlso Not (ImpVencimientosManuales = 0)) Then
 
@@ -91,6 +91,8 @@ Public Class ProcesoAsociarFacturaDUA
             Next
 
 
+            ProcessServer.ExecuteTask(Of DocumentoFacturaCompra)(AddressOf Comunes.UpdateDocument, objDoc, services)
+        Else
             ProcessServer.ExecuteTask(Of DocumentoFacturaCompra)(AddressOf Comunes.UpdateDocument, objDoc, services)
         End If
 
