@@ -38,9 +38,8 @@ Public Class CIArticuloSinMovimientos
 
         If Length(clbFechaMovimientoDesde.Value) > 0 Then
 
-            ' The filter uses the calendar's text, passed as a string value, rather than its
-            ' Value.
-            e.Filter.Add("FechaUltimoMovimiento", FilterOperator.GreaterThanOrEqual, clbFechaMovimientoDesde.Text, FilterType.String)
+            ' The filter uses the calendar's Value, so dates are compared chronologically.
+            e.Filter.Add("FechaUltimoMovimiento", FilterOperator.GreaterThanOrEqual, clbFechaMovimientoDesde.Value)
 
             ' Item and status filters are added only when a start date is present.
             e.Filter.Add("IDArticulo", FilterOperator.Equal, advArticulo.Value)
