@@ -95,10 +95,9 @@ Public Class CIRecalcularTransferencia
             ' edits made after the grid query also change which transfers the batch touches.
             CrearTransferenciaInfo(strArticulo)
             dtMovimientos = RecuperarMovimientoTransferencia(stTransferenciaInfo)
-            ' Repeats only while the query returns exactly one row, and the list is re-read
-            ' after every recalculation. The loop stops on Nothing, on zero rows, or on more
-            ' than one row, and in that last case nothing for the item is recalculated.
-            While Not dtMovimientos Is Nothing AndAlso dtMovimientos.Rows.Count = 1
+            ' Repeats while the query returns any row, and the list is re-read after every
+            ' recalculation. The loop stops on Nothing or on zero rows.
+            While Not dtMovimientos Is Nothing AndAlso dtMovimientos.Rows.Count > 0
                 dtrec = New DataRecalcularTransferencia
                 dtrec.IDLineaMovimientoEntrada = dtMovimientos.Rows(0)("IDLineaMovimientoEntrada")
                 dtrec.PrecioSalidaA = dtMovimientos.Rows(0)("PrecioSalidaA")
