@@ -236,6 +236,7 @@ Public Class CIMntoBase
         ' keep requerying after the form drops it. The incoming object is switched back to
         ' automatic.
         If Not mCIPrimaryObject Is Nothing Then mCIPrimaryObject.RequeryManually = True
+        If TypeOf mCIPrimaryObject Is Grid Then RemoveHandler CType(mCIPrimaryObject, Grid).FilterModeChanged, AddressOf Grid_FilterModeChanged
         mCIPrimaryObject = primaryObject
         If Not mCIPrimaryObject Is Nothing Then
             mCIPrimaryObject.RequeryManually = False
@@ -353,7 +354,7 @@ Public Class CIMntoBase
 
             ' The filter passed in, usually the dynamic filter, is added on top of the handler's
             ' filter, so both apply. It is only assigned directly when the handler left no filter.
-            If Not filter Is Nothing Then
+            If Not filter Is Nothing AndAlso Not CIPrimaryObject Is Nothing Then
                 If CIPrimaryObject.Filter Is Nothing Then
                     CIPrimaryObject.Filter = filter
                 Else
@@ -1135,14 +1136,13 @@ Public Class CIMntoBase
 
     ''' <summary>
     ''' Every shortcut is gated on the Enabled state of the matching command, so keys follow the
-    ''' same rules as the toolbar. F1 to F4 are caught and do nothing.
+    ''' same rules as the toolbar. F1 to F4 do nothing here and are reported as unhandled, so the
+    ''' focused control still gets them.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
-            Case Keys.F1
-            Case Keys.F2
-            Case Keys.F3
-            Case Keys.F4
+            Case Keys.F1, Keys.F2, Keys.F3, Keys.F4
+                Return False
             Case Keys.F5
                 If Me.ExecuteQuery.Enabled = Janus.Windows.UI.InheritableBoolean.True Then Me.Execute(Me.AdvancedSearchCtr1.GetDynamicFilter)
             Case System.Windows.Forms.Keys.F6
@@ -1163,8 +1163,9 @@ Public Class CIMntoBase
                 ' F12 closes the form with no state check.
                 Me.Close()
             Case Else
-                MyBase.ProcessDialogKey(keyData)
+                Return MyBase.ProcessDialogKey(keyData)
         End Select
+        Return True
     End Function
 
     Protected Overrides Sub OnControlChangedHandler(ByVal sender As Object, Optional ByVal e As System.Data.DataColumnChangeEventArgs = Nothing)
