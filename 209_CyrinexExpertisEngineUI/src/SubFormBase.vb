@@ -166,13 +166,15 @@ Partial Public Class SubFormBase
 
     Public Function AddNew() As Object Implements IBindingList.AddNew
 
-        m_Table.Rows.Add(m_Table.NewRow())
+        Dim newRow As DataRow = m_Table.NewRow()
+        m_Table.Rows.Add(newRow)
         OnListChanged(New System.ComponentModel.ListChangedEventArgs(System.ComponentModel.ListChangedType.ItemAdded, Me.m_Table.Rows.Count - 1))
 
         ' Throws unless the panel sits on a FormBase, including when it is not on any form
         ' yet.
         DirectCast(Me.FindForm, FormBase).RecordsState = RecordsState.AddNew
 
+        Return New BindingRow(newRow)
     End Function
 
     Public ReadOnly Property AllowEdit() As Boolean Implements IBindingList.AllowEdit
@@ -355,13 +357,12 @@ Partial Public Class SubFormBase
             col = Nothing
             r = Me.GetCurrentRow
             If r.RowState = DataRowState.Added Then
-                r = Nothing
                 If Table.Columns.Contains("__Exp_PF__") Then
                     col = Table.Columns("__Exp_PF__")
                 ElseIf generate Then
                     col = Table.Columns.Add("__Exp_PF__", GetType(System.Guid))
                 End If
-                If Not r Is Nothing Then
+                If Not r Is Nothing AndAlso Not col Is Nothing Then
                     If r.IsNull(col) Then
                         If generate Then
                             r.Item(col) = Guid.NewGuid
