@@ -290,7 +290,7 @@ Public Class ConsOfertasCompra
             Dim bCancel As Boolean
 
             If error_filtro Then
-                Dim iRes As DialogResult = ExpertisApp.GenerateMessage("Sólo se pueden Confirmar líneas Enviadas o no Confirmadas y cuya Oferta no esté Adjudicada o Cerrada. ¿Desea continuar.?", MessageBoxButtons.OK, MessageBoxIcon.Question)
+                Dim iRes As DialogResult = ExpertisApp.GenerateMessage("Sólo se pueden Confirmar líneas Enviadas o no Confirmadas y cuya Oferta no esté Adjudicada o Cerrada. ¿Desea continuar.?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If iRes = DialogResult.No Then bCancel = True
             End If
 
@@ -333,7 +333,7 @@ Public Class ConsOfertasCompra
                 ' fil keeps the IDOferta of every line seen so far, including removed ones. A
                 ' second line from an offer already seen stops the loop and cancels the whole
                 ' award before anything is sent.
-                If InStr(fil, oRow("IDOferta"), CompareMethod.Text) = 0 Then
+                If InStr("," & fil & ",", "," & oRow("IDOferta") & ",", CompareMethod.Text) = 0 Then
                     If Len(fil) > 0 Then fil &= ","
                     fil &= oRow("IDOferta")
                     ' A line is kept only if it has a supplier and is Confirmado, and its offer is
@@ -351,7 +351,7 @@ Public Class ConsOfertasCompra
             Next
 
             If error_filtro Then
-                Dim iRes As DialogResult = ExpertisApp.GenerateMessage("Sólo se pueden Adjudicar líneas Confirmadas, que tengan un Proveedor asignado y cuya Oferta no esté Adjudicada o Cerrada. ¿Desea continuar.?", MessageBoxButtons.OK, MessageBoxIcon.Question)
+                Dim iRes As DialogResult = ExpertisApp.GenerateMessage("Sólo se pueden Adjudicar líneas Confirmadas, que tengan un Proveedor asignado y cuya Oferta no esté Adjudicada o Cerrada. ¿Desea continuar.?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If iRes = DialogResult.No Then bCancel = True
             End If
 
@@ -379,7 +379,7 @@ Public Class ConsOfertasCompra
             Dim dtMarcados As DataTable = Grid.CheckedRecords
             Dim ok As Boolean
             Dim dv As New DataView(dtMarcados.Copy)
-            dv.RowFilter = "Estado=" & enumOfertaCabecera.Adjudicada & " OR Estado=" & enumOfertaCabecera.Cerrada
+            dv.RowFilter = "Estado<>" & enumOfertaCabecera.Adjudicada & " AND Estado<>" & enumOfertaCabecera.Cerrada
             If dv.Count > 0 Then
                 Dim iRes As DialogResult = ExpertisApp.GenerateMessage("Ha seleccionado Ofertas que no se encuentran Adjudicadas, ¿Desea continuar?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 ' ok = True means the user chose to stop, so no notice is printed.
@@ -496,7 +496,7 @@ Public Class ConsOfertasCompra
                     ' Sorting by IDProveedor puts each supplier's lines next to each other, so the
                     ' loop only compares a row with the last recipient added. Changing this sort
                     ' order would create duplicate recipients for the same supplier.
-                    For Each Row As DataRow In dtMarcados.Select(Nothing, "IDProveedor ASC, AgrupadorOferta ASC")
+                    For Each Row As DataRow In dtMarcados.Select(Nothing, "IDProveedor ASC, IDEmpresa ASC, AgrupadorOferta ASC")
                         If iDatosEnvio = 0 Then
                             ' The first row of each recipient fixes IDOferta, which is used only
                             ' to name that recipient's PDF.
