@@ -333,7 +333,7 @@ Partial Public Class MntoOfertaCompra
                     Else
                         If CBool(.Value("Adjudicado")) Then
                             e.Cancel = True
-                            ExpertisApp.GenerateMessage("Debe marcar antes la línea como adjudicada.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            ExpertisApp.GenerateMessage("Debe desmarcar antes la adjudicación de la línea.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
 
