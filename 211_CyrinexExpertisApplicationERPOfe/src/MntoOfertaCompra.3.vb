@@ -48,38 +48,44 @@ Partial Public Class MntoOfertaCompra
             dv.RowFilter = f.Compose(New AdoFilterComposer)
             ' Any matching row counts as a duplicate, and the line is refused with the message
             ' picked above.
-            If dv.Count > 0 Then
+            If Length(sError) > 0 AndAlso dv.Count > 0 Then
                e.Cancel = True
                ExpertisApp.GenerateMessage(sError, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
          End If
+         If Not e.Cancel Then blnConfirmadoLineaChanged = False
       End With
    End Sub
 
+   Private blnConfirmadoLineaChanged As Boolean
+
    ''' <summary>
-   ''' Every cell update overwrites the flag. Editing another column after Confirmado and before
-   ''' the commit clears it.
+   ''' Every cell update overwrites blnConfirmadoChanged, which the business call of that cell
+   ''' reads. Editing Confirmado also sets blnConfirmadoLineaChanged, which editing other columns
+   ''' leaves as it is and which is cleared once the line is committed.
    ''' </summary>
    Private Sub GridOfertas_UpdatingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.UpdatingCellEventArgs) Handles GridOfertas.UpdatingCell
       Select Case e.Column.Key
          Case "Confirmado"
             blnConfirmadoChanged = True
+            blnConfirmadoLineaChanged = True
          Case Else
             blnConfirmadoChanged = False
       End Select
    End Sub
 
    ''' <summary>
-   ''' The zero-price prompt appears only when Confirmado itself was just edited. Changing other
-   ''' columns on a confirmed zero-price line does not ask again.
+   ''' The zero-price prompt appears only when Confirmado was edited on the line being committed.
+   ''' Changing only other columns on a confirmed zero-price line does not ask again.
    ''' </summary>
    Private Sub GridOfertas_UpdatingRecord(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles GridOfertas.UpdatingRecord
       With GridOfertas
-         If blnConfirmadoChanged AndAlso CBool(Nz(.Value("Confirmado"), False)) AndAlso CBool(Nz(.Value("PrecioOfertado"), 0) = 0) Then
+         If blnConfirmadoLineaChanged AndAlso CBool(Nz(.Value("Confirmado"), False)) AndAlso CBool(Nz(.Value("PrecioOfertado"), 0) = 0) Then
             If ExpertisApp.GenerateMessage("El Precio Ofertado tiene valor cero. ¿Es correcto.?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                e.Cancel = True
             End If
          End If
+         If Not e.Cancel Then blnConfirmadoLineaChanged = False
       End With
    End Sub
 
@@ -176,13 +182,15 @@ Partial Public Class MntoOfertaCompra
                .Columns("IDFormaEnvio").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.NoButton
          End Select
          ' A closed offer locks the whole grid and removes the supplier and contact lookup
-         ' buttons. The Else branch does not put those buttons back.
+         ' buttons. The Else branch puts those buttons back.
          If enumEstado = CType(enumOfertaCabecera.cerrada, Integer) Then
             .AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
             .Columns("IDProveedor").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.NoButton
             .Columns("IDEmpresa").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.NoButton
          Else
             .AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
+            .Columns("IDProveedor").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Ellipsis
+            .Columns("IDEmpresa").ButtonStyle = Janus.Windows.GridEX.ButtonStyle.Ellipsis
          End If
          ' Lines can be added or deleted only in draft, and this ignores whether any line has
          ' been sent.
