@@ -21,9 +21,10 @@ Public Module OfertaCompraGeneral
 
         Dim mailOptions As New MailOptionsInfo
         Dim i As Integer = 0
-        ' One OR item per line that gets a mail, so this filter later reloads exactly those
-        ' lines to mark them as sent, and its count equals the number of mails built.
+        ' One OR item per line whose recipient has an e-mail, so this filter later reloads
+        ' exactly those lines to mark them as sent.
         Dim fil As New Filter(FilterUnionOperator.Or)
+        Dim enviados As New List(Of String)
         For Each rowLinea As DataRow In dtLineas.Select()
             Dim Id As String
             Dim DtDatos As DataTable
@@ -41,9 +42,10 @@ Public Module OfertaCompraGeneral
             End If
             If Not DtDatos Is Nothing AndAlso DtDatos.Rows.Count > 0 Then
                 If Length(DtDatos.Rows(0)("EMail")) > 0 Then
-                    If Length(DtDatos.Rows(0)("EMail")) > 0 Then
-
-                        fil.Add(New NumberFilterItem("IDLineaOferta", rowLinea("IdLineaOferta")))
+                    fil.Add(New NumberFilterItem("IDLineaOferta", rowLinea("IdLineaOferta")))
+                    ' A recipient with several lines of the same offer gets a single mail.
+                    If Not enviados.Contains(rowLinea("IDOferta") & "-" & Id) Then
+                        enviados.Add(rowLinea("IDOferta") & "-" & Id)
 
                         ' The mail array grows by one slot per recipient, and i stays its next
                         ' free index.
@@ -86,7 +88,7 @@ Public Module OfertaCompraGeneral
 
             ' The To field can be edited only with a single recipient, because the edited
             ' value is later written back into Mails(0) alone.
-            visor.EditarPara = IIf(fil.Count = 1, True, False)
+            visor.EditarPara = IIf(i = 1, True, False)
             visor.Asunto = "Petición de Oferta"
             visor.VerAdjunto = True
             Dim cuerpoMail As String
@@ -126,7 +128,7 @@ Public Module OfertaCompraGeneral
                 End If
                 ' The values entered in the dialog replace the single mail's recipients and
                 ' copies.
-                If fil.Count = 1 Then
+                If i = 1 Then
                     mailOptions.Mails(0).Email = visor.Para
                     If Length(visor.ParaCC) > 0 Then
                         mailOptions.Mails(0).EMailsCC = visor.ParaCC
@@ -167,21 +169,21 @@ Public Module OfertaCompraGeneral
                         End If
                     Next
 
-
+                    ' Fewer lines with an e-mail than input lines means some lines were skipped
+                    ' for lacking an e-mail.
+                    If fil.Count <> dtLineas.Rows.Count Then
+                        ExpertisApp.GenerateMessage("Proceso finalizado. Sólo se han enviado a Proveedores que tienen definido el e-mail.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Else
+                        ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    End If
                 Else
                     ExpertisApp.GenerateMessage("Se canceló el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
-
-                ' Fewer mails than input lines means some lines were skipped for lacking an
-                ' e-mail.
-                If mailOptions.Mails.Length <> dtLineas.Rows.Count Then
-                    ExpertisApp.GenerateMessage("Proceso finalizado. Sólo se han enviado a Proveedores que tienen definido el e-mail.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Else
-                    ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                End If
+                frm.Dispose()
             Else
                 ExpertisApp.GenerateMessage("Se canceló el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+            visor.Dispose()
 
         Else
             ExpertisApp.GenerateMessage("No se han configurado los e-mails de los proveedores de las lineas de la Oferta.", MessageBoxButtons.OK, MessageBoxIcon.Error)
