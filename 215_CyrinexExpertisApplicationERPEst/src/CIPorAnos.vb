@@ -115,6 +115,7 @@ Public Class CIPorAnos
                 ' mAgrupacion1 and mAgrupacion2 are read only after the dialog returns OK. Any
                 ' other result cancels printing.
                 Dim dlgOK As DialogResult = frsel.ShowDialog()
+                frsel.Dispose()
                 If dlgOK = DialogResult.OK Then
 
                     Dim rptEACAD As New Report("EACAD")
@@ -479,6 +480,8 @@ Public Class CIPorAnos
         If fwiMonedaB.Visible = False Then
             fwiImporte.Checked = True
             fwiMonedaA.Checked = True
+            lblMonedaA.Visible = True
+            lblMonedaB.Visible = False
             pnlMonedas.Visible = True
             lblAbrMoneda.Visible = True
         End If
