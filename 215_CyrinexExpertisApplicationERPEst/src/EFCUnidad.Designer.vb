@@ -409,7 +409,7 @@ Partial Class EFCUnidad
         'AdvFacturaHasta
         '
         Me.AdvFacturaHasta.DisplayField = "NFactura"
-        Me.AdvFacturaHasta.EntityName = "FacturaVentaCabecera"
+        Me.AdvFacturaHasta.EntityName = "FacturaCompraCabecera"
         Me.AdvFacturaHasta.Location = New System.Drawing.Point(448, 48)
         Me.AdvFacturaHasta.Name = "AdvFacturaHasta"
         Me.AdvFacturaHasta.PrimaryDataFields = "IDFactura"
@@ -428,7 +428,7 @@ Partial Class EFCUnidad
         'AdvFacturaDesde
         '
         Me.AdvFacturaDesde.DisplayField = "NFactura"
-        Me.AdvFacturaDesde.EntityName = "FacturaVentaCabecera"
+        Me.AdvFacturaDesde.EntityName = "FacturaCompraCabecera"
         Me.AdvFacturaDesde.Location = New System.Drawing.Point(448, 24)
         Me.AdvFacturaDesde.Name = "AdvFacturaDesde"
         Me.AdvFacturaDesde.PrimaryDataFields = "IDFactura"
