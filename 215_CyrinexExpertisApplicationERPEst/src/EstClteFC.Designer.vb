@@ -62,6 +62,7 @@ Partial Class EstClteFC
         Me.Label9 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label10 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label11 = New Cyrinex.Expertis.Engine.UI.Label
+        Me.Label12 = New Cyrinex.Expertis.Engine.UI.Label
         Me.Label13 = New Cyrinex.Expertis.Engine.UI.Label
         Me.lblMonedaA = New Cyrinex.Expertis.Engine.UI.Label
         Me.lblMonedaB = New Cyrinex.Expertis.Engine.UI.Label
@@ -148,6 +149,7 @@ Partial Class EstClteFC
         Me.MainPanel.Controls.Add(Me.Label9)
         Me.MainPanel.Controls.Add(Me.Label10)
         Me.MainPanel.Controls.Add(Me.Label11)
+        Me.MainPanel.Controls.Add(Me.Label12)
         Me.MainPanel.Controls.Add(Me.Label13)
         Me.MainPanel.Controls.Add(Me.lblMonedaA)
         Me.MainPanel.Controls.Add(Me.lblMonedaB)
@@ -165,6 +167,7 @@ Partial Class EstClteFC
         Me.MainPanel.Controls.SetChildIndex(Me.lblMonedaB, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.lblMonedaA, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.Label13, 0)
+        Me.MainPanel.Controls.SetChildIndex(Me.Label12, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.Label11, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.Label10, 0)
         Me.MainPanel.Controls.SetChildIndex(Me.Label9, 0)
@@ -531,6 +534,14 @@ Partial Class EstClteFC
         Me.Label11.Size = New System.Drawing.Size(24, 14)
         Me.Label11.TabIndex = 13
         Me.Label11.Text = "Octubre"
+        '
+        'Label12
+        '
+        Me.Label12.Location = New System.Drawing.Point(351, 39)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(24, 14)
+        Me.Label12.TabIndex = 14
+        Me.Label12.Text = "Noviembre"
         '
         'Label13
         '
