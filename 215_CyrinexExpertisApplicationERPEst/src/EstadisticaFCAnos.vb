@@ -123,6 +123,8 @@ Public Class EstadisticaFCAnos
 
         'Total Importe
         optImporte.Checked = True
+        lblAbrMoneda.Visible = True
+        pnlMonedas.Visible = True
 
         'ExtranJero
         cbxExtranjero.Value = enumBoolean.All
@@ -238,7 +240,9 @@ Public Class EstadisticaFCAnos
             ' the framework's own data and only gets the criteria formulas from the else branch.
             If e.Alias = "EFCAD" Then
                 Dim frm As New frmSelAgrupacion
-                If frm.ShowDialog() = DialogResult.OK Then
+                Dim resultado As DialogResult = frm.ShowDialog()
+                frm.Dispose()
+                If resultado = DialogResult.OK Then
                     Dim report As New Report("EFCAD")
 
                     ' The groupings are read from GeneralEstadistica after the dialog closes with
@@ -439,7 +443,7 @@ Public Class EstadisticaFCAnos
 
     Private Sub optImporte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optImporte.Click
         If Not optMonedaB.Visible Then
-            optImporte.Checked = False
+            optImporte.Checked = True
             optMonedaA.Checked = True
             lblAbrMoneda.Visible = True
             pnlMonedas.Visible = True
