@@ -23,6 +23,7 @@ Public Class frmSelAgrupacion
         ' dtTiposInformes must be filled before the dialog loads; both combos list the same report
         ' types.
         cboAgrupacion1.DataSource = dtTiposInformes
+        cboAgrupacion2.BindingContext = New BindingContext()
         cboAgrupacion2.DataSource = dtTiposInformes
     End Sub
 
