@@ -262,15 +262,17 @@ Public Class MntoPrintPC
 
                     ExpertisApp.GenerateMessage("Se canceló el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
+                strConfigPassword.Dispose()
                 Dim strFiles() As String
                 'Borrar ficheros que se han quedado en la carpeta
-                strFiles = Files.Directory.GetFiles(ExpertisApp.Path, "*.pdf")
+                strFiles = Files.Directory.GetFiles(ExpertisApp.Path, "RptPedidoCompra-*.pdf")
                 For Each strFile As String In strFiles
                     Files.File.Delete(strFile)
                 Next strFile
             Else
                 ExpertisApp.GenerateMessage("Se canceló el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+            frm.Dispose()
 
         Else
             ExpertisApp.GenerateMessage("No se ha configurado el e-mail en la dirección de envío del Proveedor asociada al Pedido o, en su defecto, en la ficha del Proveedor.", MessageBoxButtons.OK, MessageBoxIcon.Error)
