@@ -48,7 +48,13 @@ Public Class CtrlAction
             End If
 
             If Length(MStAction.Path) > 0 Then TxtPath.Text = MStAction.Path
-            If Length(MStAction.Secs) > 0 Then NtbTiempo.Value = MStAction.Secs
+            If Length(MStAction.Secs) > 0 Then
+                If MStAction.Type = General.ActionType.PowerPoint Then
+                    NtbTiempo.Value = MStAction.Secs - 3
+                Else
+                    NtbTiempo.Value = MStAction.Secs
+                End If
+            End If
             ChkActivated.Checked = MStAction.Activated
         Else
             ' With no action assigned, the step starts as type 0 and active, but the combo value
@@ -70,6 +76,7 @@ Public Class CtrlAction
         ' The options are taken however the dialog closes. MStCita and MStAction then refer to the
         ' same object, and its type is forced to 4.
         MStCita = objfrm.Options
+        objfrm.Dispose()
         MStAction = MStCita
         MStAction.Type = 4
     End Sub
@@ -85,6 +92,7 @@ Public Class CtrlAction
             MStAction = objFrm.Options
             MStAction.Type = 0
         End If
+        objFrm.Dispose()
     End Sub
 
     Private Sub CtrlAction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
