@@ -141,7 +141,9 @@ Public Class FrmActions
         Dim Fc As CtrlAction
         Dim i As Integer
 
+        Dim Removed As Control = FlowActions.Controls(Index)
         FlowActions.Controls.RemoveAt(Index)
+        Removed.Dispose()
 
         If FlowActions.Controls.Count = 0 Then
             CmdEliminar.Enabled = Janus.Windows.UI.InheritableBoolean.False
@@ -183,7 +185,12 @@ Public Class FrmActions
     Private Sub CmdEliminar_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles CmdEliminar.Click
         If ExpertisApp.GenerateMessage("Se borrará todo el listado de acciones actual.|¿Desea Continuar?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, vbCrLf) = DialogResult.Yes Then
             ' No Tags need renumbering because no control remains.
+            Dim Ctrls(FlowActions.Controls.Count - 1) As Control
+            FlowActions.Controls.CopyTo(Ctrls, 0)
             FlowActions.Controls.Clear()
+            For Each Ctrl As Control In Ctrls
+                Ctrl.Dispose()
+            Next
             CmdEliminar.Enabled = Janus.Windows.UI.InheritableBoolean.False
         End If
     End Sub
