@@ -177,6 +177,10 @@ Public Class FrmMain
 
             BtnExecActions.Text = "EJECUTAR ACCIONES"
 
+            TimerCheckCenter.Enabled = False
+
+            MReset.Hide()
+
             MActionNumber = 0
 
             GrdActions.Row = 0
