@@ -25,7 +25,6 @@ Partial Public Class FrmOptions
         Next
 
         If Not BlnCerrado Then
-            BtnRefrescar.Visible = True
             ' Dropped so the modal size dialog is not hidden behind this form. It is restored once
             ' the dialog closes.
             Me.TopMost = False
@@ -96,6 +95,7 @@ Partial Public Class FrmOptions
                 MFrmTask.TopMost = True
                 MFrmTask.Show()
                 BtnPreview.Text = "Cerrar Vista Pre."
+                BtnRefrescar.Visible = True
             End If
 
             Me.TopMost = True
