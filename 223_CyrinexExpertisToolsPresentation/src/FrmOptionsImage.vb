@@ -74,6 +74,7 @@ Partial Public Class FrmOptionsImage
         MFrmPreviewImage.ModoImagen = CInt(CmbSizeMode.Value)
 
         Call MFrmPreviewImage.ShowDialog()
+        MFrmPreviewImage.Dispose()
 
     End Sub
 
