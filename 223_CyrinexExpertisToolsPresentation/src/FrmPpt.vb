@@ -7,6 +7,7 @@ Public Class FrmPpt
 
     Private MyProcess As Process
     Private MStrPPT As String
+    Private FuentGrande As Font
 
 
     ''' <summary>
@@ -46,7 +47,7 @@ Public Class FrmPpt
     End Sub
 
     Private Sub FrmPpt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Dim FuentGrande As New Font("Vedana", 20, FontStyle.Bold)
+        If FuentGrande Is Nothing Then FuentGrande = New Font("Verdana", 20, FontStyle.Bold)
 
         LblError.Font = FuentGrande
     End Sub
@@ -56,6 +57,8 @@ Public Class FrmPpt
         Try
             MyProcess = Process.Start(StartInfo)
             ' If Start returns Nothing, this throws and the error label shows.
+            MyProcess.WaitForInputIdle()
+            MyProcess.Refresh()
             SetParent(MyProcess.MainWindowHandle.ToInt32, Me.Handle.ToInt32)
         Catch ex As Exception
             'Manejo de errores
