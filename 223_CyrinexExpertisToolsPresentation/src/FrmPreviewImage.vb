@@ -10,21 +10,24 @@ Public Class FrmPreviewImage
 
         Set(ByVal value As String)
 
-            Dim Imagen As New FileStream(value, FileMode.Open)
-            Dim Buffer(CInt(Imagen.Length)) As Byte
-            Imagen.Read(Buffer, 0, CInt(Imagen.Length))
-            ' The image is read from a memory copy so the file can be closed while the image keeps
-            ' its stream.
-            Dim ImagenMemoria As New MemoryStream(Buffer)
+            Dim Imagen As New FileStream(value, FileMode.Open, FileAccess.Read)
+            Try
+                Dim Buffer(CInt(Imagen.Length)) As Byte
+                Imagen.Read(Buffer, 0, CInt(Imagen.Length))
+                ' The image is read from a memory copy so the file can be closed while the image keeps
+                ' its stream.
+                Dim ImagenMemoria As New MemoryStream(Buffer)
 
-            Select Case MTipoImagen
-                Case False
-                    PnlImage.BackgroundImage = Image.FromStream(ImagenMemoria)
-                Case True
-                    PicPreview.Image = Image.FromStream(ImagenMemoria)
-            End Select
+                Select Case MTipoImagen
+                    Case False
+                        PnlImage.BackgroundImage = Image.FromStream(ImagenMemoria)
+                    Case True
+                        PicPreview.Image = Image.FromStream(ImagenMemoria)
+                End Select
 
-            Imagen.Close()
+            Finally
+                Imagen.Close()
+            End Try
         End Set
     End Property
 
