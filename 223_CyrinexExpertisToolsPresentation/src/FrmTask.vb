@@ -42,7 +42,7 @@ Public Class FrmTask
         If Length(Me.MStOptions.ImgSrcBannerWelcome) > 0 Then
             Me.PicBannerWelcome.SuspendLayout()
             Me.PicBannerWelcome.Visible = True
-            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcBannerWelcome, System.IO.FileMode.Open)
+            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcBannerWelcome, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             ReDim Str(Fs.Length)
             Fs.Read(Str, 0, Fs.Length)
             ' The bytes are copied into memory so that the image does not depend on the file
@@ -208,7 +208,13 @@ Public Class FrmTask
         Dim dr As DataRow
         If Not Me.MDtData Is Nothing AndAlso Me.MDtData.Rows.Count > 0 Then
             Me.PnlCitas.SuspendLayout()
+            Dim oldCtls(Me.PnlCitas.Controls.Count - 1) As Control
+            Me.PnlCitas.Controls.CopyTo(oldCtls, 0)
             Me.PnlCitas.Controls.Clear()
+            For Each oldCtl As Control In oldCtls
+                If oldCtl.BackgroundImage IsNot Nothing Then oldCtl.BackgroundImage.Dispose()
+                oldCtl.Dispose()
+            Next
             ' Each call fills one page from IntPos and stops at the first row that doesn't fit,
             ' keeping its index for the next tick. Example: 7 rows with NumberOfMeetings = 3 show
             ' rows 0-2, 3-5 and 6, then start again at 0.
