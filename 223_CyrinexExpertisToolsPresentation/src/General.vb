@@ -111,7 +111,7 @@ Public Class General
                         If Child.Name = "Title" AndAlso Child.ChildNodes(0) IsNot Nothing Then Action.Title = Child.ChildNodes(0).InnerText
                         If Child.Name = "FilterFromNow" Then Action.FilterFromNow = Child.ChildNodes(0).InnerText
                         If Child.Name = "NumberOfMeetings" Then Action.NumberOfMeetings = Child.ChildNodes(0).InnerText
-                        If Child.Name = "FontMeetingName" Then Action.FontMeetingName = Child.ChildNodes(0).InnerText
+                        If Child.Name = "FontMeetingName" AndAlso Child.ChildNodes(0) IsNot Nothing Then Action.FontMeetingName = Child.ChildNodes(0).InnerText
                         If Child.Name = "FontMeetingSize" Then Action.FontMeetingSize = Child.ChildNodes(0).InnerText
                         If Child.Name = "FontMeetingBold" Then Action.FontMeetingBold = Child.ChildNodes(0).InnerText
                         If Child.Name = "FontMeetingItalic" Then Action.FontMeetingItalic = Child.ChildNodes(0).InnerText
@@ -724,27 +724,27 @@ Public Class General
                     If FntStrikeout Then
                         ' Font takes its size as Single, so the Double is narrowed. A size of zero
                         ' or less makes the Font constructor throw.
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Underline Or System.Drawing.FontStyle.Strikeout)
                     Else
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Underline)
                     End If
                 Else 'Not Underline
                     If FntStrikeout Then
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Strikeout)
                     Else
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic)
                     End If
                 End If
             Else ' Not Italic
                 If FntUnderLine Then
                     If FntStrikeout Then
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline Or System.Drawing.FontStyle.Strikeout)
                     Else
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline)
                     End If
                 Else 'Not Underline
                     If FntStrikeout Then
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Strikeout)
                     Else
                         Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Bold)
                     End If
@@ -754,13 +754,13 @@ Public Class General
             If FntItalic Then
                 If FntUnderLine Then
                     If FntStrikeout Then
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Underline Or System.Drawing.FontStyle.Strikeout)
                     Else
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Underline)
                     End If
                 Else 'Not Underline
                     If FntStrikeout Then
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Strikeout)
                     Else
                         Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Italic)
                     End If
@@ -768,7 +768,7 @@ Public Class General
             Else ' Not Italic
                 If FntUnderLine Then
                     If FntStrikeout Then
-                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Regular)
+                        Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Underline Or System.Drawing.FontStyle.Strikeout)
                     Else
                         Return New Drawing.Font(FntTitle, CType(FntSize, Single), System.Drawing.FontStyle.Underline)
                     End If
