@@ -225,7 +225,7 @@ Partial Class CIEcoVidrio
         'AdvZonaCliente
         '
         Me.AdvZonaCliente.DisabledBackColor = System.Drawing.Color.White
-        Me.AdvZonaCliente.EntityName = "TipoCliente"
+        Me.AdvZonaCliente.EntityName = "Zona"
         Me.AdvZonaCliente.Location = New System.Drawing.Point(848, 32)
         Me.AdvZonaCliente.Name = "AdvZonaCliente"
         Me.AdvZonaCliente.PrimaryDataFields = "IDZona"
