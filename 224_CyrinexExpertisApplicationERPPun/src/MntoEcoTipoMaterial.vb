@@ -52,7 +52,7 @@ Public Class MntoEcoTipoMaterial
                 Dim drm() As DataRow
                 Dim dtb As DataTable
                 dtb = CType(Grid.DataSource, DataTable)
-                drm = dtb.Select("IDTipoMaterial = '" & Grid.GetValue("IDTipoMaterial") & "'")
+                drm = dtb.Select("IDTipoMaterial = '" & Replace(CStr(Grid.GetValue("IDTipoMaterial")), "'", "''") & "'")
                 If drm.Length > 0 Then
                     ExpertisApp.GenerateMessage("El Tipo Material introducido ya existe en la lista.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     e.Cancel = True
@@ -108,7 +108,7 @@ Public Class MntoEcoTipoMaterial
                 Dim drm() As DataRow
                 Dim dtb As DataTable
                 dtb = CType(GrdTipoSubMaterial.DataSource, DataTable)
-                drm = dtb.Select("IDTipoSubMaterial = '" & GrdTipoSubMaterial.GetValue("IDTipoSubMaterial") & "'")
+                drm = dtb.Select("IDTipoSubMaterial = '" & Replace(CStr(GrdTipoSubMaterial.GetValue("IDTipoSubMaterial")), "'", "''") & "'")
                 If drm.Length > 0 Then
                     ExpertisApp.GenerateMessage("El Tipo SubMaterial introducido ya existe en la lista.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     e.Cancel = True
