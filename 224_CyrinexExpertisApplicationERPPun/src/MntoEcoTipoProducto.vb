@@ -35,7 +35,7 @@ Public Class MntoEcoTipoProducto
                 Dim drm() As DataRow
                 Dim dtb As DataTable
                 dtb = CType(Grid.DataSource, DataTable)
-                drm = dtb.Select("IDTipoProducto = '" & Grid.GetValue("IDTipoProducto") & "'")
+                drm = dtb.Select("IDTipoProducto = '" & CStr(Grid.GetValue("IDTipoProducto")).Replace("'", "''") & "'")
                 If drm.Length > 0 Then
                     ExpertisApp.GenerateMessage("El Tipo Producto introducido ya existe en la lista.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     e.Cancel = True
