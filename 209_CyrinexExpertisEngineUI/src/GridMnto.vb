@@ -774,8 +774,8 @@ Partial Public Class GridMnto
    ''' <summary>
    ''' Function keys follow the command state: F2, F5, F9 and F10 act only while Search, Requery,
    ''' Ok or Cancel is enabled. F12 always closes the form. F1, F3, F4, F6, F7, F8 and F11 are
-   ''' consumed here and never reach the base class. No path assigns the result, so the function
-   ''' returns False.
+   ''' consumed here and never reach the base class. Those keys stay unhandled; the keys acted on
+   ''' here are reported as handled, and the others get the base class's result.
    ''' </summary>
    Protected Overrides Function ProcessDialogKey(ByVal keyData As System.Windows.Forms.Keys) As Boolean
      Select Case keyData
@@ -784,12 +784,14 @@ Partial Public Class GridMnto
          If [Search].Enabled = Janus.Windows.UI.InheritableBoolean.True Then
            OpenAdvancedSearch()
          End If
+         Return True
        Case Keys.F3
        Case Keys.F4
        Case Keys.F5
          If Requery.Enabled = Janus.Windows.UI.InheritableBoolean.True Then
            Me.GotoRecord(Cyrinex.Expertis.Engine.DataProviderActions.Requery)
          End If
+         Return True
        Case Keys.F6
        Case Keys.F7
        Case Keys.F8
@@ -797,15 +799,18 @@ Partial Public Class GridMnto
          If Ok.Enabled = Janus.Windows.UI.InheritableBoolean.True Then
            UpdateChanges()
          End If
+         Return True
        Case Keys.F10
          If Cancel.Enabled = Janus.Windows.UI.InheritableBoolean.True Then
            CancelEdit()
          End If
+         Return True
        Case Keys.F11
        Case Keys.F12
          Me.Close()
+         Return True
        Case Else
-         MyBase.ProcessDialogKey(keyData)
+         Return MyBase.ProcessDialogKey(keyData)
      End Select
    End Function
 
