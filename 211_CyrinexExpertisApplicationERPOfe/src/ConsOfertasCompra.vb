@@ -636,9 +636,11 @@ Public Class ConsOfertasCompra
                         Else
                             ExpertisApp.GenerateMessage("Se canceló el proceso.", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         End If
+                        DialogCuenta.Dispose()
                         Grid.UnCheckAllRecords()
                         Me.Execute()
                     End If
+                    Dialog.Dispose()
                 Else
                     ExpertisApp.GenerateMessage("Algunas líneas seleccionadas no tienen un mail asociado. Proceso cancelado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
