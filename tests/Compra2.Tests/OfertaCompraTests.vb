@@ -103,6 +103,20 @@
         End Try
     End Sub
 
+    ' A line of the offer still in progress (O211-0002) is not awarded: its notice of non-acceptance
+    ' is asked about first, and answering No prints none (issue 95).
+    <Test()> Public Sub LaNoAceptacionDeUnaOfertaSinAdjudicarSePreguntaAntes()
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CONSOFCOMP"), Cyrinex.Expertis.Engine.UI.CIMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Pantallas.Marcar(form, "IDOferta", "O211-0002")
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Notificaciones de no-Aceptación de Ofertas", Function(f As System.Windows.Forms.Form, t As String) System.Windows.Forms.DialogResult.No)
+            CollectionAssert.AreEqual({"Ha seleccionado Ofertas que no se encuentran Adjudicadas, ¿Desea continuar?"}, textos)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub GenerarPedidoDeLaOfertaAdjudicadaCreaElPedidoDelProveedorAdjudicado()
         Dim id As String = NuevaOferta(True)
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MNTOOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
