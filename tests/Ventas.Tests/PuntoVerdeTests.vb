@@ -95,6 +95,21 @@
         End Try
     End Sub
 
+    ' A code with an apostrophe is checked against the listed materials like any other and saved (issue 95).
+    <Test()> Public Sub MntoEcoTipoMaterialGuardaUnCodigoConApostrofo()
+        Dim form As GridMnto = DirectCast(Pantallas.Abrir("ECOTIPOMAT"), GridMnto)
+        Try
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(form.Grid, -1, "IDTipoMaterial", "PL'A"))
+            Pantallas.SinMensajes(Sub() Pantallas.Escribir(form.Grid, Pantallas.Fila(form.Grid, "IDTipoMaterial", "PL'A"), "DescTipoMaterial", "Plástico"))
+            Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
+            Assert.AreEqual(1, New EcoTipoMaterial().SelOnPrimaryKey("PL'A").Rows.Count)
+        Finally
+            Dim m As New EcoTipoMaterial
+            Dim dt As DataTable = m.SelOnPrimaryKey("PL'A")
+            If dt.Rows.Count > 0 Then m.Delete(dt)
+        End Try
+    End Sub
+
     <Test()> Public Sub LosMaestrosDeEnvasesMuestranSusFilas()
         For Each p As String() In {New String() {"ECOTIPOPROD", "IDTipoProducto", "BEB"}, New String() {"ECOTIPOMAT", "IDTipoMaterial", "VID"},
                                    New String() {"ECOTIPOENV", "IDTipoEnvase", "BOT"}, New String() {"ECOCOMIND", "IDComerIndus", "IND"}}
