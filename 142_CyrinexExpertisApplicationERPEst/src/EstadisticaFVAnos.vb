@@ -118,6 +118,8 @@ Public Class EstadisticaFVAnos
         Me.lblMonedaA.Text = " -  " & Me.mMonedaA.Texto
         Me.lblMonedaB.Visible = False
         Me.optImporteNeto.Checked = True
+        Me.lblAbrMoneda.Visible = True
+        Me.pnlMonedas.Visible = True
         Me.cbxExtranjero.Value = enumBoolean.None
         Me.cbxCEE.Value = enumBoolean.None
         Me.cbxAño1.Value = Date.Today.Year
@@ -243,7 +245,9 @@ Public Class EstadisticaFVAnos
                 Dim drEstadistica() As DataRow
                 'gestionar lo de una selección de agrupación de la estadística
                 Dim frmAgrupacion As New frmSelAgrupacion
-                If frmAgrupacion.ShowDialog = DialogResult.OK Then
+                Dim resultado As DialogResult = frmAgrupacion.ShowDialog
+                frmAgrupacion.Dispose()
+                If resultado = DialogResult.OK Then
                     ' Each filter formula is set only when that filter has a value, so unset
                     ' formulas keep the report defaults.
                     Dim rptEstadistica As New Report("EFVAD")
