@@ -212,13 +212,14 @@ Public Class EstadisticaAVAnos
 
         Me.cbxAño.Value = Date.Today.Year
 
-        ' Resets to net amount in currency A. The panel is shown again because quantity mode hides
-        ' it.
+        ' Resets to net amount in currency A. The panel and the abbreviation are shown again
+        ' because quantity mode hides them.
         Me.optImporte.Checked = True
         Me.optCantidad.Checked = False
 
         Me.optMonedaA.Checked = True
         Me.pnlMonedas.Visible = True
+        Me.lblAbrMoneda.Visible = True
         Me.lblMonedaA.Text = " -  " & Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(New Task(Of Date, MonedaInfo)(AddressOf Moneda.MonedaA), Date.MinValue).Texto
         Me.lblMonedaA.Visible = True
         Me.lblMonedaB.Visible = False
@@ -239,6 +240,7 @@ Public Class EstadisticaAVAnos
             If e.Alias = "EAVAD" Then
                 Dim fwiAgru As New frmSelAgrupacion()
                 Dim result As DialogResult = fwiAgru.ShowDialog()
+                fwiAgru.Dispose()
                 ' mAgrupacion1 and mAgrupacion2 are read only after the dialog closes with OK.
                 If result = DialogResult.OK Then
 
@@ -526,6 +528,8 @@ Public Class EstadisticaAVAnos
         ' that quantity mode hid the currency controls.
         If Not Me.optMonedaB.Visible Then
             Me.optImporte.Checked = True
+            Me.lblMonedaA.Visible = True
+            Me.lblMonedaB.Visible = False
             Me.optMonedaA.Checked = True
             Me.lblAbrMoneda.Visible = True
             Me.pnlMonedas.Visible = True
