@@ -5,6 +5,7 @@ Public Class frmSelAgrupacion
     Private Sub frmSelAgrupacion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' dtTiposInformes must be filled before the form loads; both lists show its Tipo column.
         cboAgrupacion1.SetDataBinding(dtTiposInformes, "")
+        cboAgrupacion2.BindingContext = New BindingContext()
         cboAgrupacion2.SetDataBinding(dtTiposInformes, "")
     End Sub
 
