@@ -98,6 +98,7 @@ Public Class CIPorAnos
         fwiCantidad.Checked = False
         fwiMonedaA.Checked = True
         pnlMonedas.Visible = True
+        lblAbrMoneda.Visible = True
         lblMonedaA.Text = " -  " & ExpertisApp.ExecuteTask(Of Date, MonedaInfo)(AddressOf Moneda.MonedaA).Texto
         lblMonedaA.Visible = True
         lblMonedaB.Visible = False
@@ -301,10 +302,9 @@ Public Class CIPorAnos
 #Region " CONTROLES"
 
     Private Sub LoadEnums()
-        Dim enumBoolean As New EnumData("enumBoolean")
-        FwiExtranjero.DataSource = enumBoolean
-        fwiCEE.DataSource = enumBoolean
-        cmbEmpresaGrupo.DataSource = enumBoolean
+        FwiExtranjero.DataSource = New EnumData("enumBoolean")
+        fwiCEE.DataSource = New EnumData("enumBoolean")
+        cmbEmpresaGrupo.DataSource = New EnumData("enumBoolean")
     End Sub
 
 #End Region
