@@ -67,13 +67,11 @@ Public Class EstadisticaFCAnos
     End Sub
 
     Private Sub LoadEnums()
-        ' One EnumData instance is the source for all three yes/no/all combos.
-        Dim enumBoolean As New EnumData("enumBoolean")
+        ' Each yes/no/all combo has its own EnumData, so each keeps its own choice.
+        cbxExtranjero.DataSource = New EnumData("enumBoolean")
+        cbxCEE.DataSource = New EnumData("enumBoolean")
 
-        cbxExtranjero.DataSource = enumBoolean
-        cbxCEE.DataSource = enumBoolean
-
-        cbxEmpresaGrupo.DataSource = enumBoolean
+        cbxEmpresaGrupo.DataSource = New EnumData("enumBoolean")
     End Sub
 
     ''' <summary>
@@ -445,6 +443,7 @@ Public Class EstadisticaFCAnos
         If Not optMonedaB.Visible Then
             optImporte.Checked = True
             optMonedaA.Checked = True
+            lblMonedaB.Visible = False
             lblAbrMoneda.Visible = True
             pnlMonedas.Visible = True
         End If
