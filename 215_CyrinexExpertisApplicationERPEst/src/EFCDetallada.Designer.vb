@@ -304,7 +304,7 @@ Partial Class EFCDetallada
         '
         Me.FwiIDAlbaran.DisabledBackColor = System.Drawing.Color.White
         Me.FwiIDAlbaran.DisplayField = "NAlbaran"
-        Me.FwiIDAlbaran.EntityName = "AlbaranVentaCabecera"
+        Me.FwiIDAlbaran.EntityName = "AlbaranCompraCabecera"
         Me.FwiIDAlbaran.Location = New System.Drawing.Point(86, 96)
         Me.FwiIDAlbaran.Name = "FwiIDAlbaran"
         Me.FwiIDAlbaran.SecondaryDataFields = "IDAlbaran"
@@ -323,7 +323,7 @@ Partial Class EFCDetallada
         '
         Me.FwiIDPedido.DisabledBackColor = System.Drawing.Color.White
         Me.FwiIDPedido.DisplayField = "NPedido"
-        Me.FwiIDPedido.EntityName = "PedidoVentaCabecera"
+        Me.FwiIDPedido.EntityName = "PedidoCompraCabecera"
         Me.FwiIDPedido.Location = New System.Drawing.Point(86, 122)
         Me.FwiIDPedido.Name = "FwiIDPedido"
         Me.FwiIDPedido.SecondaryDataFields = "IDPedido"
