@@ -25,4 +25,20 @@
         End Try
     End Sub
 
+    ' In currency B the lines come from the currency-B view, as the report heading and the total's rounding
+    ' are in B; the components' detail is in currency A alone (issue 95).
+    <Test()> Public Sub EFVDetalladaEnMonedaBConComponentesMuestraLaMonedaB()
+        Dim form As CIMnto = Nothing
+        Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("DFVD"), CIMnto))
+        Try
+            Pantallas.Campo(Of AdvSearch)(form, "fwiCliente").Text = "V032CLI"
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.RadioButton)(form, "fwiMonedaB").Checked = True
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "ChkDetalle").Checked = True
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Assert.AreEqual("VFrmEstadisticaFVDetalladaB", form.Grid.ViewName)
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
 End Class
