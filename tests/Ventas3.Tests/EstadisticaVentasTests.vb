@@ -98,6 +98,17 @@
         Assert.AreEqual(600, CDbl(form.Grid.GetRow(i).Cells("STotalLinea").Value))
     End Sub
 
+    ' Quantity, then net amount again: the statistics total the amounts, not the quantities (issue 95).
+    <Test()> Public Sub EstadisticaAVAnosVuelveAlImporteTrasLaCantidad()
+        Dim form As CIMnto = AbrirConsulta("ESTAVANOS")
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboTipo").Value = "Cliente"
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxAño").Value = 2026
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.RadioButton)(form, "optCantidad").PerformClick()
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.RadioButton)(form, "optImporte").PerformClick()
+        Pantallas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(600, form.Grid.GetRow(Fila(form.Grid, "ID1", "V032CLI")).Cells("SMarzo").Value, "the amount, not the quantity")
+    End Sub
+
     <Test()> Public Sub EstadisticaFVAnosSumaLoFacturadoPorMesYComparaAños()
         Dim form As CIMnto = AbrirConsulta("ESTFVANOS")
         Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxTipo").Value = "Cliente"
