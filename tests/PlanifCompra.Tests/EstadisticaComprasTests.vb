@@ -127,6 +127,50 @@
         End Try
     End Sub
 
+    ' Quantity, then amount again: the statistics total the amounts, not the quantities (issue 95).
+    <Test()> Public Sub EstadisticaFCAnosVuelveAlImporteTrasLaCantidad()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = AbrirConsulta("ESTFCANOS")
+            Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxTipo").Value = "Proveedor"
+            Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cbxAño1").Value = 2026
+            Control(Of Cyrinex.Expertis.Engine.UI.RadioButton)(form, "optCantidad").PerformClick()
+            Control(Of Cyrinex.Expertis.Engine.UI.RadioButton)(form, "optImporte").PerformClick()
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim i As Integer = Valores(form.Grid, "ID1").IndexOf("P215PROV")
+            Assert.GreaterOrEqual(i, 0)
+            Assert.AreEqual(30, CDbl(form.Grid.GetRow(i).Cells("SMarzo").Value), "30, not 10 kg")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ' The invoice range lookups find purchase invoices: from FC-P215-2 on, FC-P215-1 is left out (issue 95).
+    <Test()> Public Sub EFCUnidadFiltraPorLaFacturaDeCompraElegida()
+        Try
+            Dim uni As Cyrinex.Expertis.Engine.UI.CIMnto = AbrirConsulta("ESTFCUNI")
+            Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(uni, "cbxUnidad").Value = "S215"
+            Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(uni, "AdvFacturaDesde").Text = "FC-P215-2"
+            Pantallas.SinMensajes(Sub() uni.Execute())
+            Dim facturas As List(Of String) = Valores(uni.Grid, "NFactura")
+            CollectionAssert.Contains(facturas, "FC-P215-2")
+            CollectionAssert.DoesNotContain(facturas, "FC-P215-1")
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
+    ' The delivery note lookup finds purchase delivery notes: AC-P215 gives its invoice line (issue 95).
+    <Test()> Public Sub EFCDetalladaFiltraPorElAlbaranDeCompraElegido()
+        Try
+            Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = AbrirConsulta("ESTFCDET")
+            Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "FwiIDAlbaran").Text = "AC-P215"
+            Pantallas.SinMensajes(Sub() form.Execute())
+            CollectionAssert.AreEqual({"992151"}, Valores(form.Grid, "IDLineaFactura"))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub ActFacComQuitaYDevuelveLaMarcaDel347()
         Dim cab As New FacturaCompraCabecera
         Try
