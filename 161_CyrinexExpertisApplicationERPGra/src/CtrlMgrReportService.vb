@@ -95,7 +95,7 @@ Public Class CtrlMgrReportService
     ''' True after OK (the new URL shown, or the control's removal raised), False on Cancel.
     ''' </summary>
     Private Function AbrirForm() As Boolean
-        Dim Frm As New FrmConfigReportService
+        Using Frm As New FrmConfigReportService
         Frm.URL = MOptionsSource.URL
         If Frm.ShowDialog() = DialogResult.OK Then
             If Frm.BorrarControl Then
@@ -107,6 +107,7 @@ Public Class CtrlMgrReportService
             End If
             Return True
         End If
+        End Using
         Return False
     End Function
 
