@@ -842,7 +842,12 @@ Public Class MntoCuadroMando
             Me.CmdListConfig.Commands.Clear()
             Me.CmdTextConfig.ControlValue = Nothing
             Me.FrmCuadroMando.Text = "Cuadro de Mando: "
+            Dim CtrlsAnteriores(Me.TableMain.Controls.Count - 1) As Control
+            Me.TableMain.Controls.CopyTo(CtrlsAnteriores, 0)
             Me.TableMain.Controls.Clear()
+            For Each CtrlAnterior As Control In CtrlsAnteriores
+                CtrlAnterior.Dispose()
+            Next
             Me.NumCols.Value = 5
             Me.NumRows.Value = 5
             Me.SetColumnAndRows(Convert.ToInt32(Me.NumCols.Value), Convert.ToInt32(Me.NumRows.Value))
