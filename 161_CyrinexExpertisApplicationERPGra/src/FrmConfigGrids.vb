@@ -447,7 +447,7 @@ Public Class FrmConfigGrids
             Me.MUpdate = True
         End If
 
-        If Me.MArea <> Me.CmbArea.Value Then
+        If Not (Me.MArea = -1 AndAlso Length(Me.CmbArea.Value) = 0) AndAlso Me.MArea <> Me.CmbArea.Value Then
             Me.MUpdate = True
         End If
 
