@@ -189,6 +189,58 @@ Imports Cyrinex.Expertis.Application.ERP.Graphics
         If cab.Rows.Count > 0 Then cabeceras.Delete(cab)
     End Sub
 
+    ' A grid of ten fields and ten sorts, saved from the designer (MGR), loads back with its ten
+    ' columns and sorts: the tenth tags (Field10, Order10, TypeOrder10) are read whole.
+    <Test()> Public Sub UnGridDeDiezCamposSeGuardaYSeCargaConSusDiezColumnas()
+        Dim campos As String() = {"IDCliente", "DescCliente", "RazonSocial", "CifCliente", "IDPais", "IDMoneda", "IDFormaPago", "IDCondicionPago", "IDDiaPago", "IDFormaEnvio"}
+        Dim graficos As New Graficos
+        Dim origen As DataTable = graficos.AddNewForm()
+        origen.Rows(0)("Descripcion") = "Clientes en diez campos (prueba)"
+        origen.Rows(0)("Sentencia") = "SELECT " & String.Join(", ", campos) & " FROM tbMaestroCliente"
+        origen.Rows(0)("TipoSentencia") = 1
+        origen.Rows(0)("TipoGrafico") = 3
+        origen.Rows(0)("TipoRegistro") = 1
+        origen.Rows(0)("TipoAreaGrafico") = 5
+        origen = graficos.Update(origen)
+        BorrarCuadroMando("Stocks en diez campos (prueba)")
+        Dim form As Form = ShellSession.OpenProgram("MGR")
+        Try
+            Dim areas As Janus.Windows.UI.CommandBars.UICommand = Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdAreas")
+            areas.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().Single(Function(c) CInt(c.Tag) = 5).PerformClick()
+            Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdNuevaConfig").PerformClick()
+            Application.DoEvents()
+            Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdTextConfig").ControlValue = "Stocks en diez campos (prueba)"
+
+            Dim grid As New CtrlMgrGrid
+            Dim orden As CtrlMgrGrid.DataOrdersSource() = campos.Select(Function(c, i) New CtrlMgrGrid.DataOrdersSource(c, If(i = 9, 1, 0))).ToArray()
+            grid.OptionsSource = New CtrlMgrGrid.DataOptionsSource(campos, CInt(origen.Rows(0)("IDGrafico")), "Clientes en diez campos (prueba)", Nothing, 5, orden)
+            grid.LayoutSource = New CtrlMgrGrid.DataLayoutSource(0, 0, 0, 0)
+            grid.EstadoDiseño = True
+            Dim dsgn As New DesignContainer
+            Dim tabla As TableLayoutPanel = Campo(Of TableLayoutPanel)(form, "TableMain")
+            dsgn.Table = tabla
+            dsgn.Dock = DockStyle.Fill
+            dsgn.Content = grid
+            tabla.Controls.Add(dsgn, 0, 0)
+
+            Using DatosEmpresaTests.Responder(DialogResult.Yes)
+                Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdGuardarConfig").PerformClick()
+            End Using
+            Application.DoEvents()
+
+            Dim cargado As CtrlMgrGrid = DirectCast(tabla.GetControlFromPosition(0, 0), CtrlMgrGrid)
+            Dim rejilla As Janus.Windows.GridEX.GridEX = Campo(Of Janus.Windows.GridEX.GridEX)(cargado, "Grid1")
+            CollectionAssert.AreEqual(campos, (From c As GridEXColumn In rejilla.RootTable.Columns Select c.Key).ToArray())
+            Assert.AreEqual(10, rejilla.RootTable.SortKeys.Count)
+            Assert.AreEqual("IDFormaEnvio", rejilla.RootTable.SortKeys(9).Column.Key)
+            Assert.AreEqual(Janus.Windows.GridEX.SortOrder.Descending, rejilla.RootTable.SortKeys(9).SortOrder)
+        Finally
+            BorrarCuadroMando("Stocks en diez campos (prueba)")
+            ShellSession.CloseForms()
+            graficos.Delete(graficos.Filter(New FilterItem("Descripcion", FilterOperator.Equal, "Clientes en diez campos (prueba)")))
+        End Try
+    End Sub
+
     ' The dashboard's filters dialog keeps the value typed for each chart's filter.
     <Test()> Public Sub LosFiltrosDelCuadroMandoGuardanElValorDeCadaGrafico()
         Dim info As New GraphicInfo(161001, False)
