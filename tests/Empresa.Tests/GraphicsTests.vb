@@ -241,6 +241,36 @@ Imports Cyrinex.Expertis.Application.ERP.Graphics
         End Try
     End Sub
 
+    ' In the dashboard designer (MGR), clearing a loaded dashboard's controls and cancelling the
+    ' changes loads the saved dashboard again.
+    <Test()> Public Sub CancelarLosCambiosDelCuadroMandoLoVuelveACargar()
+        Dim form As Form = ShellSession.OpenProgram("MGR")
+        Try
+            Dim areas As Janus.Windows.UI.CommandBars.UICommand = Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdAreas")
+            areas.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().Single(Function(c) CInt(c.Tag) = 0).PerformClick()
+            Dim lista As Janus.Windows.UI.CommandBars.UICommand = Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdListConfig")
+            lista.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().Single(Function(c) CInt(c.Tag) = 161101).PerformClick()
+            Application.DoEvents()
+            Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdConfig").PerformClick()
+            Application.DoEvents()
+            Dim tabla As TableLayoutPanel = Campo(Of TableLayoutPanel)(form, "TableMain")
+            Using DatosEmpresaTests.Responder(DialogResult.Yes)
+                Campo(Of Cyrinex.Expertis.Engine.UI.Button)(form, "BtnClearControls").PerformClick()
+            End Using
+            Assert.AreEqual(0, tabla.Controls.Count)
+
+            Using DatosEmpresaTests.Responder(DialogResult.Yes)
+                Campo(Of Janus.Windows.UI.CommandBars.UICommand)(form, "CmdCancelarConfig").PerformClick()
+            End Using
+            Application.DoEvents()
+            Assert.AreEqual(1, tabla.Controls.Count)
+            Assert.IsInstanceOf(Of CtrlMgrGrid)(tabla.GetControlFromPosition(0, 0))
+            Assert.AreEqual(2, tabla.GetColumnSpan(tabla.GetControlFromPosition(0, 0)))
+        Finally
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ' The dashboard's filters dialog keeps the value typed for each chart's filter.
     <Test()> Public Sub LosFiltrosDelCuadroMandoGuardanElValorDeCadaGrafico()
         Dim info As New GraphicInfo(161001, False)
