@@ -271,6 +271,43 @@ Imports Cyrinex.Expertis.Application.ERP.Graphics
         End Try
     End Sub
 
+    ' The grid's configuration dialog gives back the fields left checked: a field checked is added
+    ' once, a field unchecked is taken out.
+    <Test()> Public Sub LaConfiguracionDelGridAnadeElCampoMarcado()
+        CollectionAssert.AreEqual({"DescCliente", "IDCliente"}, CamposTrasPulsarIDCliente("DescCliente"))
+    End Sub
+
+    <Test()> Public Sub LaConfiguracionDelGridQuitaElCampoDesmarcado()
+        CollectionAssert.AreEqual({"DescCliente"}, CamposTrasPulsarIDCliente("IDCliente", "DescCliente"))
+    End Sub
+
+    ''' <summary>
+    ''' The fields the configuration dialog of the customers' grid (161003) gives back after the
+    ''' user, with the fields given checked, clicks IDCliente in the field list and accepts.
+    ''' </summary>
+    Private Shared Function CamposTrasPulsarIDCliente(ByVal ParamArray campos As String()) As String()
+        Dim frm As New FrmConfigGrids
+        Try
+            frm.OrigenDatos = 161003
+            frm.DescOrigenDatos = "Clientes"
+            frm.Campos = campos
+            frm.CamposOrders = New CtrlMgrGrid.DataOrdersSource() {}
+            frm.Entidad = "Cliente"
+            frm.Area = 0
+            frm.Show()
+            Application.DoEvents()
+            Dim lista As CheckedListBox = Campo(Of CheckedListBox)(frm, "ChkCampos")
+            lista.SelectedIndex = lista.Items.IndexOf("IDCliente")
+            lista.SetItemChecked(lista.SelectedIndex, Not lista.GetItemChecked(lista.SelectedIndex))
+            Campo(Of Cyrinex.Expertis.Engine.UI.Button)(frm, "BtnAceptar").PerformClick()
+            Assert.AreEqual(DialogResult.OK, frm.DialogResult)
+            Return frm.Campos
+        Finally
+            frm.Close()
+            frm.Dispose()
+        End Try
+    End Function
+
     ' The dashboard's filters dialog keeps the value typed for each chart's filter.
     <Test()> Public Sub LosFiltrosDelCuadroMandoGuardanElValorDeCadaGrafico()
         Dim info As New GraphicInfo(161001, False)
