@@ -163,6 +163,7 @@ Partial Public Class MntoOfertas
 
             Dim frm As New LanzarPedidoCompra(info)
             If frm.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                frm.Dispose()
                 Exit Sub
             End If
 
@@ -172,6 +173,7 @@ Partial Public Class MntoOfertas
             Dim ofertas(0) As DataOfertaComercial
             ofertas(0) = New DataOfertaComercial(CurrentRow("IDOfertaComercial"), Nothing, Nothing)
             Dim DataProc As New DataPrcCrearPedidoOfertaComercial(ofertas, frm.IDContador, False)
+            frm.Dispose()
             Dim DataEng As New DataEngine
             Dim oLog As LogProcess = DataEng.RunProcess(GetType(PrcCrearPedidoCompraOfertaComercial), DataProc)
             CommonMembers.TratarLog(oLog, enumTipoDocumentoCreado.PedidoCompra, True, True, Nothing)
@@ -275,8 +277,10 @@ Partial Public Class MntoOfertas
                     ' route, structure or order is created.
                     If frmArt.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                         oArticulo.Update(frmArt.Origen)
+                        frmArt.Dispose()
                     Else
                         ExpertisApp.GenerateMessage("Proceso cancelado", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        frmArt.Dispose()
                         frm.Dispose()
                         Exit Sub
                     End If
