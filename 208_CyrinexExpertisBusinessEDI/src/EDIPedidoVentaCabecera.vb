@@ -133,8 +133,8 @@ Public Class EDIPedidoVentaCabecera
                 End If
 
                 ' SortedList.Add throws on a duplicate key, so two lines with the same
-                ' ClaveEDI in one batch stop the loop.
-                args.Add(oResultado.ClaveEDI, oResultado.ClaveEDI)
+                ' ClaveEDI in one batch stop the loop. An empty or unread line has no ClaveEDI.
+                If Not oResultado.ClaveEDI Is Nothing Then args.Add(oResultado.ClaveEDI, oResultado.ClaveEDI)
 
             Next
 
