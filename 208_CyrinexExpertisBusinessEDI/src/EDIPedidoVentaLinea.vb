@@ -96,7 +96,7 @@ Public Class EDIPedidoVentaLinea
         oPVL.Campos("Factor") = General.GetNumerico(lin.Substring(167, 15))
         oPVL.Campos("FechaEntrega") = General.GetFecha(lin.Substring(182, 12))
         oPVL.Campos("Precio") = General.GetNumerico(lin.Substring(194, 15))
-        oPVL.Campos("IDTipoIva") = Trim(lin.Substring(212, 3))
+        oPVL.Campos("IDTipoIva") = Trim(lin.Substring(209, 3))
         oPVL.Campos("Texto") = Trim(lin.Substring(212, 100))
         oPVL.Campos("Muelle") = Trim(lin.Substring(312, 25))
         oPVL.Campos("PuntoDescarga") = Trim(lin.Substring(336, 25))
@@ -228,6 +228,7 @@ Public Class EDIPedidoVentaLinea
                         filtro.Add(New StringFilterItem("IDCliente", data.Campos("IDCliente")))
                         filtro.Add(New StringFilterItem("CodigoEDI", data.Campos("RefEAN")))
                         Dim tArticuloCliente2 As DataTable = oArtCliente.Filter(filtro)
+                        If tArticuloCliente2.Rows.Count > 0 Then data.Campos("IDArticulo") = tArticuloCliente2.Rows(0)("IDArticulo")
                         If tArticuloCliente2.Rows.Count = 0 AndAlso Length(data.Campos("DUN14")) > 0 Then
                             filtro.Clear()
                             filtro.Add(New StringFilterItem("IDCliente", data.Campos("IDCliente")))
@@ -240,29 +241,35 @@ Public Class EDIPedidoVentaLinea
                             End If
                         End If
 
-                        'Busca referencia del consignatario y si no del cliente
-                        filtro.Clear()
-                        filtro.Add(New StringFilterItem("IDConsignatario", oConsignatario))
-                        filtro.Add(New StringFilterItem("CodigoEDI", data.Campos("RefEAN")))
-                        tArticuloCliente2 = AdminData.GetData("vAuxClienteArticuloCliente", filtro)
-                        If tArticuloCliente2.Rows.Count = 0 Then
-                            If Length(data.Campos("DUN14")) > 0 Then
-                                filtro.Clear()
-                                filtro.Add(New StringFilterItem("IDConsignatario", oConsignatario))
-                                filtro.Add(New StringFilterItem("CodigoEDI", data.Campos("DUN14")))
-                                tArticuloCliente2 = New DataEngine().Filter("vAuxClienteArticuloCliente", filtro)
+                        If Length(data.Campos("IDArticulo")) = 0 Then
+                            'Busca referencia del consignatario y si no del cliente
+                            filtro.Clear()
+                            filtro.Add(New StringFilterItem("IDConsignatario", oConsignatario))
+                            filtro.Add(New StringFilterItem("CodigoEDI", data.Campos("RefEAN")))
+                            tArticuloCliente2 = AdminData.GetData("vAuxClienteArticuloCliente", filtro)
+                            If tArticuloCliente2.Rows.Count = 0 Then
+                                If Length(data.Campos("DUN14")) > 0 Then
+                                    filtro.Clear()
+                                    filtro.Add(New StringFilterItem("IDConsignatario", oConsignatario))
+                                    filtro.Add(New StringFilterItem("CodigoEDI", data.Campos("DUN14")))
+                                    tArticuloCliente2 = New DataEngine().Filter("vAuxClienteArticuloCliente", filtro)
 
-                                If tArticuloCliente2.Rows.Count = 0 Then
-                                    Dim Direcarticulo As DataTable
-                                    Direcarticulo = odtArticulo.Filter(New StringFilterItem("CodigoBarras", data.Campos("RefEAN")))
-                                    If Direcarticulo.Rows.Count = 0 Then
-                                        Direcarticulo = odtArticulo.Filter(New StringFilterItem("CodigoBarras", data.Campos("DUN14")))
-                                        If IsNothing(Direcarticulo) OrElse Direcarticulo.Rows.Count = 0 Then
-                                            ' EscribirError reads the error type back from
-                                            ' services, so the type must be registered before
-                                            ' each call.
-                                            services.RegisterService(TipoErrorDatosEDILineas.ArticuloPedido, GetType(TipoErrorDatosEDILineas))
-                                            ProcessServer.ExecuteTask(Of dataEDIPedidoVentaLinea)(AddressOf EscribirError, data, services)
+                                    If tArticuloCliente2.Rows.Count = 0 Then
+                                        Dim Direcarticulo As DataTable
+                                        Direcarticulo = odtArticulo.Filter(New StringFilterItem("CodigoBarras", data.Campos("RefEAN")))
+                                        If Direcarticulo.Rows.Count = 0 Then
+                                            Direcarticulo = odtArticulo.Filter(New StringFilterItem("CodigoBarras", data.Campos("DUN14")))
+                                            If IsNothing(Direcarticulo) OrElse Direcarticulo.Rows.Count = 0 Then
+                                                ' EscribirError reads the error type back from
+                                                ' services, so the type must be registered before
+                                                ' each call.
+                                                services.RegisterService(TipoErrorDatosEDILineas.ArticuloPedido, GetType(TipoErrorDatosEDILineas))
+                                                ProcessServer.ExecuteTask(Of dataEDIPedidoVentaLinea)(AddressOf EscribirError, data, services)
+                                            Else
+                                                data.Campos("Errores") = Nothing
+                                                data.Campos("IDArticulo") = Direcarticulo.Rows(0)("IDArticulo")
+                                                data.Campos("DescArticulo") = Direcarticulo.Rows(0)("DescArticulo") & String.Empty
+                                            End If
                                         Else
                                             data.Campos("Errores") = Nothing
                                             data.Campos("IDArticulo") = Direcarticulo.Rows(0)("IDArticulo")
@@ -270,23 +277,28 @@ Public Class EDIPedidoVentaLinea
                                         End If
                                     Else
                                         data.Campos("Errores") = Nothing
-                                        data.Campos("IDArticulo") = Direcarticulo.Rows(0)("IDArticulo")
-                                        data.Campos("DescArticulo") = Direcarticulo.Rows(0)("DescArticulo") & String.Empty
+                                        data.Campos("IDArticulo") = tArticuloCliente2.Rows(0)("IDArticulo")
                                     End If
                                 Else
-                                    data.Campos("Errores") = Nothing
-                                    data.Campos("IDArticulo") = tArticuloCliente2.Rows(0)("IDArticulo")
+                                    Dim Direcarticulo As DataTable = odtArticulo.Filter(New StringFilterItem("CodigoBarras", data.Campos("RefEAN")))
+                                    If Not IsNothing(Direcarticulo) AndAlso Direcarticulo.Rows.Count > 0 Then
+                                        data.Campos("Errores") = Nothing
+                                        data.Campos("IDArticulo") = Direcarticulo.Rows(0)("IDArticulo")
+                                        data.Campos("DescArticulo") = Direcarticulo.Rows(0)("DescArticulo") & String.Empty
+                                    Else
+                                        ' Carried-over header errors are dropped here, so only the
+                                        ' ArticuloCliente message remains on the line.
+                                        data.Campos("Errores") = Nothing
+                                        services.RegisterService(TipoErrorDatosEDILineas.ArticuloCliente, GetType(TipoErrorDatosEDILineas))
+                                        ProcessServer.ExecuteTask(Of dataEDIPedidoVentaLinea)(AddressOf EscribirError, data, services)
+                                    End If
                                 End If
                             Else
-                                ' Carried-over header errors are dropped here, so only the
-                                ' ArticuloCliente message remains on the line.
                                 data.Campos("Errores") = Nothing
-                                services.RegisterService(TipoErrorDatosEDILineas.ArticuloCliente, GetType(TipoErrorDatosEDILineas))
-                                ProcessServer.ExecuteTask(Of dataEDIPedidoVentaLinea)(AddressOf EscribirError, data, services)
+                                data.Campos("IDArticulo") = tArticuloCliente2.Rows(0)("IDArticulo")
                             End If
                         Else
                             data.Campos("Errores") = Nothing
-                            data.Campos("IDArticulo") = tArticuloCliente2.Rows(0)("IDArticulo")
                         End If
 
                     Else
@@ -379,10 +391,12 @@ Public Class EDIPedidoVentaLinea
         End If
 
         ' Line errors are appended to the header's existing errors with a CRLF between them,
-        ' never replacing them.
+        ' never replacing them. The header's errors that the line copied are not appended again.
         If Length(data.Campos("Errores")) > 0 Then
             If Length(ocol.Rows(0)("Errores")) > 0 Then
-                ocol.Rows(0)("Errores") = ocol.Rows(0)("Errores") & vbCrLf & data.Campos("Errores")
+                Dim erroresLinea As String = data.Campos("Errores").ToString
+                If erroresLinea.StartsWith(ocol.Rows(0)("Errores").ToString, StringComparison.Ordinal) Then erroresLinea = erroresLinea.Substring(ocol.Rows(0)("Errores").ToString.Length)
+                If Length(erroresLinea) > 0 Then ocol.Rows(0)("Errores") = ocol.Rows(0)("Errores") & vbCrLf & erroresLinea
             Else
                 ocol.Rows(0)("Errores") = data.Campos("Errores")
             End If
