@@ -233,6 +233,16 @@ Imports Cyrinex.Expertis.Business.CRM
         Assert.AreEqual(25, fila("MargenOfertaTrabajo"))
     End Sub
 
+    <Test()> Public Sub SinPrecioElPrecioSaleDelCosteYElMargenDeLaLinea()
+        Dim fila As BusinessData = LineaEnMemoria()
+        fila("MargenOfertaTrabajo") = 25.0
+        Dim bo As New OfertaComercialDetalle
+        bo.ApplyBusinessRule("CosteUnitario", 8.0, fila, Contexto())
+        Assert.AreEqual(10, fila("Precio"), 0.0001, "the unit cost 8 with 25% on cost")
+        Assert.AreEqual(100, fila("ImpOfertaVenta"), 0.0001, "10 units at 10")
+        Assert.AreEqual(80, fila("ImpCosteOferta"), 0.0001)
+    End Sub
+
     <Test()> Public Sub ElPresupuestoDeCosteRecalculaSuPrecioConSusMargenes()
         Dim fila As New BusinessData
         For Each campo As String In New String() {"CosteMatStdA", "CosteOpeStdA", "CosteExtStdA", "CosteVarStdA", "PorcentajeMat", "PorcentajeOpe", _
