@@ -311,6 +311,75 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
         End Try
     End Sub
 
+    ''' <summary>Deletes the EDI order of the customer's order number, with its lines.</summary>
+    Private Shared Sub BorrarPedidoEDI(ByVal pedido As String)
+        Dim bo As New EDIPedidoVentaCabecera
+        Dim cab As DataTable = bo.Filter(New StringFilterItem("PedidoCliente", pedido))
+        For Each dr As DataRow In cab.Rows
+            Dim lin As New EDIPedidoVentaLinea
+            lin.Delete(lin.Filter(New NumberFilterItem("IDPedidoEDI", dr("IDPedidoEDI"))))
+        Next
+        bo.Delete(cab)
+    End Sub
+
+    ' A header file that ends in a blank line: the headers before it are stored (issue 95).
+    <Test()> Public Sub UnaLineaEnBlancoEnLasCabecerasNoDetieneLaLectura()
+        Dim datos As New dataFicheros
+        datos.formato = enumFormatosEDI.Expertis
+        datos.CabecerasEDI = New String() {Cabecera("E0000005", "8400000000017", "8400000000024", "PC-EDI-5"), ""}
+        datos.LineasEDI = New String() {}
+        Try
+            ExpertisApp.ExecuteTask(Of dataFicheros, Boolean)(AddressOf LecturaFicherosEDI.LeerFicherosEDI, datos)
+            Dim cab As DataTable = New EDIPedidoVentaCabecera().Filter(New StringFilterItem("PedidoCliente", "PC-EDI-5"))
+            Assert.AreEqual("EDICLI", cab.Rows(0)("IDCliente"))
+        Finally
+            BorrarPedidoEDI("PC-EDI-5")
+        End Try
+    End Sub
+
+    ' A line with an EAN only, that no article of the customer has: the article whose barcode it
+    ' is (issue 95).
+    <Test()> Public Sub UnaLineaSinDUN14TomaElArticuloDeSuCodigoDeBarras()
+        Dim articulos As New Articulo
+        Dim art As DataTable = articulos.SelOnPrimaryKey("EDI-ART")
+        art.Rows(0)("CodigoBarras") = "8412345678912"
+        articulos.Update(art)
+        Dim l As Char() = Linea("E0000006", "", 5, 2).ToCharArray()
+        Poner(l, 76, 17, "8412345678912")
+        Dim datos As New dataFicheros
+        datos.formato = enumFormatosEDI.Expertis
+        datos.CabecerasEDI = New String() {Cabecera("E0000006", "8400000000017", "8400000000024", "PC-EDI-6")}
+        datos.LineasEDI = New String() {New String(l)}
+        Try
+            ExpertisApp.ExecuteTask(Of dataFicheros, Boolean)(AddressOf LecturaFicherosEDI.LeerFicherosEDI, datos)
+            Dim cab As DataTable = New EDIPedidoVentaCabecera().Filter(New StringFilterItem("PedidoCliente", "PC-EDI-6"))
+            Dim lin As DataTable = New EDIPedidoVentaLinea().Filter(New NumberFilterItem("IDPedidoEDI", cab.Rows(0)("IDPedidoEDI")))
+            Assert.AreEqual("EDI-ART", lin.Rows(0)("IDArticulo"))
+            Assert.AreEqual(0, Len(cab.Rows(0)("Errores") & String.Empty), CStr(cab.Rows(0)("Errores") & String.Empty))
+        Finally
+            BorrarPedidoEDI("PC-EDI-6")
+            art = articulos.SelOnPrimaryKey("EDI-ART")
+            art.Rows(0)("CodigoBarras") = DBNull.Value
+            articulos.Update(art)
+        End Try
+    End Sub
+
+    ' A header whose receiver is unknown, with a line found by the customer's reference: the
+    ' header's error is on it once (issue 95).
+    <Test()> Public Sub ElErrorDeLaCabeceraNoSeRepitePorSusLineas()
+        Dim datos As New dataFicheros
+        datos.formato = enumFormatosEDI.Expertis
+        datos.CabecerasEDI = New String() {Cabecera("E0000007", "8400000000017", "9999999999999", "PC-EDI-7")}
+        datos.LineasEDI = New String() {Linea("E0000007", "REF-100", 1, 1)}
+        Try
+            ExpertisApp.ExecuteTask(Of dataFicheros, Boolean)(AddressOf LecturaFicherosEDI.LeerFicherosEDI, datos)
+            Dim errores As String = CStr(New EDIPedidoVentaCabecera().Filter(New StringFilterItem("PedidoCliente", "PC-EDI-7")).Rows(0)("Errores"))
+            Assert.AreEqual(1, errores.Split(New String() {"El Receptor '9999999999999'"}, StringSplitOptions.None).Length - 1, errores)
+        Finally
+            BorrarPedidoEDI("PC-EDI-7")
+        End Try
+    End Sub
+
     ' A customer that checks the last delivery note of its EDI orders: an order whose last note
     ' is not the one Expertis served is left out of the integration, logged as an error.
     <Test()> Public Sub UnPedidoCuyoUltimoAlbaranNoCoincideNoSeIntegra()
