@@ -15,8 +15,9 @@ Public Class MntoConsolidaEjercicio
 
     Private Sub CrearEjercicio()
 
-        Dim frm As New frmEjercicioNuevo()
+        Using frm As New frmEjercicioNuevo()
         frm.MainFunction()
+        End Using
 
     End Sub
 
