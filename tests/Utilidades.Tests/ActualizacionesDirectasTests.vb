@@ -36,4 +36,28 @@
         Assert.IsTrue(IsDBNull(New Cyrinex.Expertis.Business.Negocio.FacturaCompraCabecera().SelOnPrimaryKey(20402).Rows(0)("IDFacturaDUA")))
     End Sub
 
+    ' A declaration whose payments are already gone still gets linked to the invoice, whose own
+    ' payments stay as they are.
+    <Test()> Public Sub AsociarUnaFacturaDUASinPagosGuardaElVinculo()
+        Dim pago As New Cyrinex.Expertis.Business.Negocio.Pago
+        Dim pagosDua As DataTable = pago.Filter(New NumberFilterItem("IDFactura", 20401))
+        Dim copia As DataTable = pagosDua.Copy()
+        pago.Delete(pagosDua)
+        Try
+            Dim datos As New Cyrinex.Expertis.Business.ActualizacionesDirectas.ProcesoAsociarFacturaDUA.DataAsociarFacturaDUA(20402, 20401)
+            ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.ActualizacionesDirectas.ProcesoAsociarFacturaDUA.DataAsociarFacturaDUA)(AddressOf Cyrinex.Expertis.Business.ActualizacionesDirectas.ProcesoAsociarFacturaDUA.AsociarFacturaDUA, datos)
+
+            Assert.AreEqual(20401, CInt(New Cyrinex.Expertis.Business.Negocio.FacturaCompraCabecera().SelOnPrimaryKey(20402).Rows(0)("IDFacturaDUA")))
+            CollectionAssert.AreEqual(New Double() {500, 500}, Pagos(20402))
+        Finally
+            ExpertisApp.ExecuteTask(Of Cyrinex.Expertis.Business.ActualizacionesDirectas.ProcesoAsociarFacturaDUA.DataAsociarFacturaDUA)(AddressOf Cyrinex.Expertis.Business.ActualizacionesDirectas.ProcesoAsociarFacturaDUA.DesAsociarFacturaDUA, New Cyrinex.Expertis.Business.ActualizacionesDirectas.ProcesoAsociarFacturaDUA.DataAsociarFacturaDUA(20402))
+            If Pagos(20401).Count = 0 Then
+                For Each r As DataRow In copia.Rows
+                    r.SetAdded()
+                Next
+                pago.Update(copia)
+            End If
+        End Try
+    End Sub
+
 End Class
