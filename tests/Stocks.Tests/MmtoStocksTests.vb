@@ -53,6 +53,32 @@
         Assert.IsFalse(Ayudas.Columna(form.Grid, "IDArticulo").Contains("S206-TUERCA"))
     End Sub
 
+    ' With a second transfer of the nut awaiting recalculation, ticking the nut recalculates both.
+    <Test()> Public Sub RecalculoDeTransferenciasRecalculaTodasLasDelArticulo()
+        Dim hm As New HistoricoMovimiento
+        Dim primera As DataTable = hm.Filter(New NumberFilterItem("IDMovimiento", 920600))
+        Dim segunda As DataTable = primera.Clone()
+        For Each r As DataRow In primera.Rows
+            Dim n As DataRow = segunda.NewRow()
+            n.ItemArray = r.ItemArray
+            n("IDLineaMovimiento") = CInt(r("IDLineaMovimiento")) + 20
+            n("IDMovimiento") = 920620
+            n("FechaDocumento") = New Date(2026, 11, 5)
+            segunda.Rows.Add(n)
+        Next
+        hm.Update(segunda)
+        Try
+            Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIRECALCTRANSF"), CIMnto)
+            Ayudas.SinMensajes(Sub() form.Execute())
+            Ayudas.Marcar(form, "IDArticulo", "S206-TUERCA")
+            Ayudas.Accion(form, "Recalcular Transferencia", Function(t As String) DialogResult.OK)
+            Assert.AreEqual(2.5, CDbl(hm.SelOnPrimaryKey(920602).Rows(0)("PrecioA")), 0.000001)
+            Assert.AreEqual(2.5, CDbl(hm.SelOnPrimaryKey(920622).Rows(0)("PrecioA")), 0.000001)
+        Finally
+            hm.Delete(hm.Filter(New NumberFilterItem("IDMovimiento", 920620)))
+        End Try
+    End Sub
+
     <Test()> Public Sub TransferenciasPorAlmacenDeSalida()
         Dim data As New ProcesoStocks.DataRecuperarMovimientosTransferencia
         data.IDArticulo = "S206-TUERCA"
