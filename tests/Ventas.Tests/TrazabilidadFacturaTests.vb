@@ -44,4 +44,32 @@
         End Try
     End Sub
 
+    ' A second invoice of the customer bills an assembly (a line with no delivery note, which sorts
+    ' first) and the rest of the note AV184-1 that FV184-1 billed: the note shows under both invoices.
+    <Test()> Public Sub ElAlbaranFacturadoEnDosFacturasSeMuestraEnAmbas()
+        GuardarTabla(NuevaFila(New FacturaVentaCabecera, New Object() {"IDFactura", 1840002, "NFactura", "FV184-2", "FechaFactura", New Date(2026, 3, 31), "IDCliente", "C184CLI", "UsuarioAudi", "admin"}))
+        GuardarTabla(NuevaFila(New FacturaVentaLinea, New Object() {"IDLineaFactura", 1840002, "IDFactura", 1840002, "IDArticulo", "C184ART", "DescArticulo", "Montaje", "Cantidad", 1, "Precio", 100, "Importe", 100}))
+        GuardarTabla(NuevaFila(New FacturaVentaLinea, New Object() {"IDLineaFactura", 1840003, "IDFactura", 1840002, "IDArticulo", "C184ART", "DescArticulo", "Panel aislante", "Cantidad", 10, "Precio", 20, "Importe", 200, "IDLineaAlbaran", 1840001}))
+        Dim form As CIMnto = DirectCast(Pantallas.Abrir("TFV"), CIMnto)
+        Try
+            Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvCliente").Value = "C184CLI"
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim arbol As TreeView = Pantallas.Control(Of TreeView)(form, "TvSeg")
+            Assert.AreEqual(2, arbol.Nodes.Count)
+            Dim segunda As TreeNode = arbol.Nodes(1)
+            StringAssert.StartsWith("Factura: FV184-2", segunda.Text)
+            StringAssert.StartsWith("Albarán: AV184-1", segunda.Nodes(0).Text)
+            StringAssert.StartsWith("Pedido: PV184-1", segunda.Nodes(0).Nodes(0).Text)
+        Finally
+            Pantallas.Cerrar()
+            For Each bo As BusinessHelper In New BusinessHelper() {New FacturaVentaLinea, New FacturaVentaCabecera}
+                Dim dt As DataTable = bo.Filter(New NumberFilterItem("IDFactura", 1840002))
+                For Each r As DataRow In dt.Rows
+                    r.Delete()
+                Next
+                GuardarTabla(dt)
+            Next
+        End Try
+    End Sub
+
 End Class
