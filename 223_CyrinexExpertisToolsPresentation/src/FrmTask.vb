@@ -49,24 +49,24 @@ Public Class FrmTask
             ' stream, which is closed just below. GDI+ reads from the stream it was created from
             ' for as long as the image exists.
             Ms = New System.IO.MemoryStream(Str)
+            Fs.Close()
 
             Me.PicBannerWelcome.Image = Image.FromStream(Ms)
             Me.PicBannerWelcome.SizeMode = CType(Me.MStOptions.ImgSrcBannerWelcomeMode, System.Windows.Forms.PictureBoxSizeMode)
-            Fs.Close()
             Me.PicBannerWelcome.ResumeLayout()
         Else
             Me.PicBannerWelcome.Visible = False
         End If
         If Length(Me.MStOptions.ImgSrcCabecera) > 0 Then
             Me.PnlWelcome.Visible = True
-            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcCabecera, System.IO.FileMode.Open)
+            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcCabecera, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             ReDim Str(Fs.Length)
             Fs.Read(Str, 0, Fs.Length)
             Ms = New System.IO.MemoryStream(Str)
+            Fs.Close()
 
             Me.PnlWelcome.BackgroundImage = Image.FromStream(Ms)
             Me.PnlWelcome.BackgroundImageLayout = CType(Me.MStOptions.ImgSrcCabeceraMode, System.Windows.Forms.ImageLayout)
-            Fs.Close()
         Else
             Me.PnlWelcome.Visible = False
         End If
@@ -74,14 +74,14 @@ Public Class FrmTask
         If Length(Me.MStOptions.ImgSrcBannerPie) > 0 Then
             Me.PicBannerPie.SuspendLayout()
             Me.PicBannerPie.Visible = True
-            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcBannerPie, System.IO.FileMode.Open)
+            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcBannerPie, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             ReDim Str(Fs.Length)
             Fs.Read(Str, 0, Fs.Length)
             Ms = New System.IO.MemoryStream(Str)
+            Fs.Close()
 
             Me.PicBannerPie.Image = Image.FromStream(Ms)
             Me.PicBannerPie.SizeMode = CType(Me.MStOptions.ImgSrcBannerPieMode, System.Windows.Forms.PictureBoxSizeMode)
-            Fs.Close()
             Me.PicBannerPie.ResumeLayout()
         Else
             Me.PicBannerPie.Visible = False
@@ -89,26 +89,26 @@ Public Class FrmTask
         If Length(Me.MStOptions.ImgSrcPie) > 0 Then
             Me.PnlPie.suspendlayout()
             Me.PnlPie.Visible = True
-            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcPie, System.IO.FileMode.Open)
+            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcPie, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             ReDim Str(Fs.Length)
             Fs.Read(Str, 0, Fs.Length)
             Ms = New System.IO.MemoryStream(Str)
+            Fs.Close()
 
             Me.PnlPie.BackgroundImage = Image.FromStream(Ms)
             Me.PnlPie.BackgroundImageLayout = CType(Me.MStOptions.ImgSrcPieMode, System.Windows.Forms.ImageLayout)
-            Fs.Close()
             Me.PnlPie.ResumeLayout()
         End If
         If Length(Me.MStOptions.ImgSrcCont) > 0 Then
             Me.PnlCitas.SuspendLayout()
-            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcCont, System.IO.FileMode.Open)
+            Fs = New System.IO.FileStream(Me.MStOptions.ImgSrcCont, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             ReDim Str(Fs.Length)
             Fs.Read(Str, 0, Fs.Length)
             Ms = New System.IO.MemoryStream(Str)
+            Fs.Close()
 
             Me.PnlCitas.BackgroundImage = Image.FromStream(Ms)
             Me.PnlCitas.BackgroundImageLayout = CType(Me.MStOptions.ImgSrcContMode, System.Windows.Forms.ImageLayout)
-            Fs.Close()
             Me.PnlCitas.ResumeLayout()
         End If
         ' TimePages is in seconds. Until this runs, TimerPages keeps the designer interval of 5000
@@ -243,14 +243,14 @@ Public Class FrmTask
                             Dim Fs As System.IO.FileStream
                             Dim Str() As Byte
                             Dim Ms As System.IO.MemoryStream
-                            Fs = New System.IO.FileStream(Me.MStOptions.TaskParImage, System.IO.FileMode.Open)
+                            Fs = New System.IO.FileStream(Me.MStOptions.TaskParImage, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                             ReDim Str(Fs.Length)
                             Fs.Read(Str, 0, Fs.Length)
                             Ms = New System.IO.MemoryStream(Str)
+                            Fs.Close()
 
                             ctl.BackgroundImage = Image.FromStream(Ms)
                             ctl.BackgroundImageLayout = CType(Me.MStOptions.TaskParImageMode, System.Windows.Forms.ImageLayout)
-                            Fs.Close()
                         Else
                             ctl.LblHorario.BackColor = Color.FromArgb(Me.MStOptions.TaskParColor)
                             ctl.LblSala.BackColor = Color.FromArgb(Me.MStOptions.TaskParColor)
@@ -265,14 +265,14 @@ Public Class FrmTask
                             Dim Str() As Byte
                             Dim Ms As System.IO.MemoryStream
 
-                            Fs = New System.IO.FileStream(Me.MStOptions.TaskImparImage, System.IO.FileMode.Open)
+                            Fs = New System.IO.FileStream(Me.MStOptions.TaskImparImage, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                             ReDim Str(Fs.Length)
                             Fs.Read(Str, 0, Fs.Length)
                             Ms = New System.IO.MemoryStream(Str)
+                            Fs.Close()
 
                             ctl.BackgroundImage = Image.FromStream(Ms)
                             ctl.BackgroundImageLayout = CType(Me.MStOptions.TaskImparImageMode, System.Windows.Forms.ImageLayout)
-                            Fs.Close()
                         Else
                             ctl.LblHorario.BackColor = Color.FromArgb(Me.MStOptions.TaskImparColor)
                             ctl.LblSala.BackColor = Color.FromArgb(Me.MStOptions.TaskImparColor)
@@ -314,14 +314,14 @@ Public Class FrmTask
                 Dim Fs As System.IO.FileStream
                 Dim Str() As Byte
                 Dim Ms As System.IO.MemoryStream
-                Fs = New System.IO.FileStream(Me.MStOptions.ImgNoTask, System.IO.FileMode.Open)
+                Fs = New System.IO.FileStream(Me.MStOptions.ImgNoTask, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 ReDim Str(Fs.Length)
                 Fs.Read(Str, 0, Fs.Length)
                 Ms = New System.IO.MemoryStream(Str)
+                Fs.Close()
 
                 Me.ImgNoCitas.BackgroundImage = Image.FromStream(Ms)
                 Me.ImgNoCitas.BackgroundImageLayout = CType(Me.MStOptions.ImgNoTaskMode, System.Windows.Forms.ImageLayout)
-                Fs.Close()
                 Me.ImgNoCitas.Visible = True
 
                 Me.ImgNoCitas.BringToFront()
