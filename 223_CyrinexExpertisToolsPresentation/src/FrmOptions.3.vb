@@ -168,15 +168,14 @@ Partial Public Class FrmOptions
 #Region " Eventos Principales "
 
     ''' <summary>
-    ''' Runs on every activation, not once, so a new Font is built each time the dialog regains
-    ''' focus.
+    ''' Runs on every activation, not once; the Font is built on the first and kept for the next.
     ''' </summary>
     Private Sub FrmOptions_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         '*** 08-10-2007
-        Dim Font As Font
+        Static Font As Font
 
-        Font = New Font("Verdana", 8.25, FontStyle.Bold)
+        If Font Is Nothing Then Font = New Font("Verdana", 8.25, FontStyle.Bold)
 
         FrmCabecera.Font = Font
         FrmCitas.Font = Font
@@ -720,6 +719,7 @@ Partial Public Class FrmOptions
             ' would draw it.
             FrmPreviewImage.ModoImagen = CmbImgModeBannerWel.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -738,6 +738,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgWelcome.Text
             FrmPreviewImage.ModoImagen = CmbImgModeWel.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -756,6 +757,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgTaskPar.Text
             FrmPreviewImage.ModoImagen = CmbImgModeTaskPar.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -774,6 +776,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgTaskImpar.Text
             FrmPreviewImage.ModoImagen = CmbImgModeTaskImpar.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -792,6 +795,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgPiePrin.Text
             FrmPreviewImage.ModoImagen = CmbImgModePiePrin.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -810,6 +814,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgPieSec.Text
             FrmPreviewImage.ModoImagen = CmbImgModePieSec.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -828,6 +833,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgSrcNoCitas.Text
             FrmPreviewImage.ModoImagen = CmbImageModeNoCitas.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
@@ -846,6 +852,7 @@ Partial Public Class FrmOptions
             FrmPreviewImage.Imagen = TxtImgSrcCont.Text
             FrmPreviewImage.ModoImagen = CmbImgModeCont.Value
             FrmPreviewImage.ShowDialog()
+            FrmPreviewImage.Dispose()
         End If
 
     End Sub
