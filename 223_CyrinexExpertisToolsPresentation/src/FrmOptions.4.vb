@@ -97,6 +97,7 @@ Partial Public Class FrmOptions
                 BtnPreview.Text = "Cerrar Vista Pre."
                 BtnRefrescar.Visible = True
             End If
+            MFrmSizePreview.Dispose()
 
             Me.TopMost = True
         Else
