@@ -98,3 +98,8 @@ ALTER TABLE "tbPlanContable" ADD COLUMN IF NOT EXISTS "Balance" boolean DEFAULT 
 ALTER TABLE "tbPlanContable" ADD COLUMN IF NOT EXISTS "Propietario" varchar(50);
 ALTER TABLE "tbPlanContable" ADD COLUMN IF NOT EXISTS "IdEmpresaConsolidacion" uuid;
 ALTER TABLE "tbPlanContable" ADD COLUMN IF NOT EXISTS "Partida" varchar(25);
+
+-- The purchase invoice's total in currency A and the supplier's name as invoiced, which the
+-- intercompany invoice check (ConsolidaFactInterEmpresa, CICONSOLFACT) reads beside the sale's.
+ALTER TABLE "tbFacturaCompraCabecera" ADD COLUMN IF NOT EXISTS "ImpTotalA" double precision DEFAULT 0;
+ALTER TABLE "tbFacturaCompraCabecera" ADD COLUMN IF NOT EXISTS "RazonSocial" varchar(300);
