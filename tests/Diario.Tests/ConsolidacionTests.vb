@@ -131,4 +131,35 @@
         End Try
     End Sub
 
+    ' "Validar facturas" (CICONSOLFACT) on the group year: the company's sale to a group customer is
+    ' paired with the purchase the group supplier's invoice records (same number, tax id and amount).
+    <Test()> Public Sub LaValidacionDeFacturasEmparejaLaVentaConSuCompra()
+        Dim sql As String() = {
+            "INSERT INTO tbMaestroCliente (IDCliente, DescCliente, CifCliente, BaseDatos) VALUES ('CFACLI', 'Grupo', 'B95000001', 'd0000000-0000-0000-0000-000000000001')",
+            "INSERT INTO tbMaestroProveedor (IDProveedor, DescProveedor, CifProveedor, BaseDatos) VALUES ('CFAPRO', 'Grupo', 'B95000001', 'd0000000-0000-0000-0000-000000000001')",
+            "INSERT INTO tbFacturaVentaCabecera (IDFactura, NFactura, FechaFactura, IDCliente, CifCliente, RazonSocial, IDEjercicio, ImpTotal, ImpTotalA) VALUES (950001, 'CFA-1', '2024-03-01', 'CFACLI', 'B95000001', 'Grupo', 'DIA24', 500, 500)",
+            "INSERT INTO tbFacturaCompraCabecera (IDFactura, NFactura, FechaFactura, IDProveedor, SuFactura, SuFechaFactura, CifProveedor, RazonSocial, IDEjercicio, ImpTotal, ImpTotalA) VALUES (950001, 'CFC-1', '2024-03-01', 'CFAPRO', 'CFA-1', '2024-03-01', 'B95000001', 'Grupo', 'DIA24', 500, 500)"}
+        Try
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                For Each s As String In sql
+                    Cyrinex.Expertis.Engine.DAL.AdminData.Execute(s, Cyrinex.Expertis.Engine.DAL.ExecuteCommand.ExecuteNonQuery, False)
+                Next
+            End Using
+            Dim form As CIMnto = Nothing
+            Pantallas.Responder(Sub() form = CType(ShellSession.OpenProgram("CICONSOLFACT"), CIMnto), DialogResult.OK)
+            Pantallas.Campo(Of AdvSearch)(form, "AdvEjercicio").Value = Grupo
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim grid As GridEX = Pantallas.Campo(Of GridEX)(form, "Grid")
+            Assert.AreEqual(New List(Of String) From {"CFA-1"}, Pantallas.Columna(grid, "NFacturaCompra"))
+            Assert.AreEqual(New List(Of String) From {""}, Pantallas.Columna(grid, "Error"))
+        Finally
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                For Each s As String In {"DELETE FROM tbFacturaCompraCabecera WHERE IDFactura = 950001", "DELETE FROM tbFacturaVentaCabecera WHERE IDFactura = 950001",
+                                         "DELETE FROM tbMaestroProveedor WHERE IDProveedor = 'CFAPRO'", "DELETE FROM tbMaestroCliente WHERE IDCliente = 'CFACLI'"}
+                    Cyrinex.Expertis.Engine.DAL.AdminData.Execute(s, Cyrinex.Expertis.Engine.DAL.ExecuteCommand.ExecuteNonQuery, False)
+                Next
+            End Using
+        End Try
+    End Sub
+
 End Class
