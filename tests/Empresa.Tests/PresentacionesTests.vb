@@ -56,6 +56,26 @@
         Assert.AreEqual(30, acciones(0).Secs)
     End Sub
 
+    ' The actions editor opened from the program shows the saved action and adds another step.
+    <Test()> Public Sub ElEditorDeAccionesAnadeUnPaso()
+        Cyrinex.Expertis.Tools.PresentationTasks.General.SaveActions({Accion(0, "imagen.jpg", 5)})
+        Dim form As Form = Nothing
+        Ayudas.Responder(Sub() form = ShellSession.OpenProgram("PRESENTACIONES"), DialogResult.OK)
+        Dim pasos As Integer = -1
+        Dim textos As List(Of String) = Ayudas.Responder(Sub() Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "BtnEditActions").PerformClick(), Function(t As String) DialogResult.OK,
+                                                         Sub(dialogo As Form)
+                                                             Try
+                                                                 Ayudas.Campo(Of Janus.Windows.UI.CommandBars.UICommand)(dialogo, "_CmdAdd").PerformClick()
+                                                                 pasos = Ayudas.Campo(Of FlowLayoutPanel)(dialogo, "_FlowActions").Controls.Count
+                                                             Finally
+                                                                 dialogo.DialogResult = DialogResult.Cancel
+                                                             End Try
+                                                         End Sub)
+
+        CollectionAssert.IsEmpty(textos)
+        Assert.AreEqual(2, pasos)
+    End Sub
+
     ' A font asked for bold and italic is both.
     <Test()> Public Sub UnaFuenteNegritaYCursivaLlevaAmbosEstilos()
         Using fuente As System.Drawing.Font = Cyrinex.Expertis.Tools.PresentationTasks.General.GetFont(True, True, False, False, "Verdana", 12)
