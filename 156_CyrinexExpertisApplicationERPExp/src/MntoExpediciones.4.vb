@@ -36,7 +36,7 @@ Partial Public Class MntoExpediciones
                 If mlngIDDireccionEnvio > 0 Then
                     ' When the same address is picked again, the save and the refresh are both
                     ' skipped.
-                    If .Value(.Columns("IDDireccionEnvio").Index) <> mlngIDDireccionEnvio Then
+                    If Nz(.Value(.Columns("IDDireccionEnvio").Index), 0) <> mlngIDDireccionEnvio Then
                         Dim dt As DataTable
                         Dim PV As New PedidoVentaCabecera
                         ' The delivery address is saved on the order header, so every grid
