@@ -89,6 +89,30 @@
         CollectionAssert.AreEqual({"Polígono 3", "E156DEP", "La dirección de envío actual no es la predeterminada.", "El almacén es de depósito."}, datos)
     End Sub
 
+    ' An order with no delivery address (IDDireccionEnvio null) gets the address picked in the dialog.
+    <Test()> Public Sub UnaDireccionDeEnvioSeAsignaAlPedidoQueNoLaTiene()
+        Dim pvc As New PedidoVentaCabecera
+        Dim dtPed As DataTable = pvc.SelOnPrimaryKey(991561)
+        dtPed.Rows(0)("IDDireccionEnvio") = DBNull.Value
+        pvc.Update(dtPed)
+        Try
+            Dim form As CIMnto = Expediciones("EXPEDICIONES")
+            form.Grid.Row = Ayudas.Fila(form.Grid, "IDLineaPedido", "991561")
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() form.GetType().GetMethod("AbrirFormDireccionEnvio", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing),
+                                Function(f As Form, texto As String)
+                                    ' The address the search offers for the customer, then OK.
+                                    CType(f, Object).mlngIDDireccion = 991562
+                                    Pantallas.Control(Of System.Windows.Forms.Button)(f, "cmdOK").PerformClick()
+                                    Return DialogResult.OK
+                                End Function)
+            Assert.AreEqual(991562, CInt(pvc.SelOnPrimaryKey(991561).Rows(0)("IDDireccionEnvio")), String.Join(" | ", textos))
+        Finally
+            dtPed = pvc.SelOnPrimaryKey(991561)
+            dtPed.Rows(0)("IDDireccionEnvio") = 991561
+            pvc.Update(dtPed)
+        End Try
+    End Sub
+
     <Test()> Public Sub ExpedicionesSinLineasMarcadasNoCreaAlbaran()
         Dim form As CIMnto = Expediciones("EXPEDICIONES")
         Dim comando As Janus.Windows.UI.CommandBars.UICommand = form.ExecuteActions.Commands("E156V")
