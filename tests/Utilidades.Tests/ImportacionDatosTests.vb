@@ -47,6 +47,40 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Accepting the import folder a second time, when it already holds the template the user filled
+    ''' in, saves the folder and keeps the template.
+    ''' </summary>
+    <Test()> Public Sub LaParametrizacionGuardaLaRutaYConservaLaPlantillaQueYaEsta()
+        Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "imp181-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        IO.File.WriteAllText(IO.Path.Combine(carpeta, "ImportacionBBDD.xls"), "datos del usuario")
+        ' The blank template the program ships in its folder.
+        Dim plantilla As String = IO.Path.Combine(ExpertisApp.Path, "ImportacionBBDD.xls")
+        Dim nueva As Boolean = Not IO.File.Exists(plantilla)
+        If nueva Then IO.File.WriteAllText(plantilla, "plantilla")
+        Dim parametro As New Cyrinex.Expertis.Business.General.Parametro
+        Dim anterior As Object = parametro.SelOnPrimaryKey("PATHIMPORT").Rows(0)("Valor")
+        Dim form As CIMnto = Nothing
+        Ayudas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("IMPORDATOS"), CIMnto), DialogResult.OK)
+        Try
+            Dim textos As List(Of String) = Ayudas.Accion(form, "Parametrización", Function(texto As String) DialogResult.OK,
+                Sub(f As Form)
+                    Ayudas.Control(Of System.Windows.Forms.Control)(f, "txtPath").Text = carpeta
+                    Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmbAceptar").PerformClick()
+                End Sub)
+            Assert.AreEqual(carpeta, parametro.SelOnPrimaryKey("PATHIMPORT").Rows(0)("Valor"), String.Join(" | ", textos))
+            Assert.AreEqual("datos del usuario", IO.File.ReadAllText(IO.Path.Combine(carpeta, "ImportacionBBDD.xls")))
+        Finally
+            Dim dt As DataTable = parametro.SelOnPrimaryKey("PATHIMPORT")
+            dt.Rows(0)("Valor") = anterior
+            parametro.Update(dt)
+            IO.Directory.Delete(carpeta, True)
+            If nueva Then IO.File.Delete(plantilla)
+            Pantallas.Cerrar()
+        End Try
+    End Sub
+
     ''' <summary>The fields of a table read from its schema: its key, in the table's order.</summary>
     <Test()> Public Sub LosCamposDeUnaTablaSeLeenDeSuEsquema()
         Dim f As New Filter(FilterUnionOperator.Or)
