@@ -214,12 +214,6 @@ Public Class MntoPrintAV
       ' exported PDF contains only that note.
       dtTemp = CType(Me.Grid.DataSource, DataTable).Clone
 
-      ' Every PDF in ExpertisApp.Path is deleted here and again after sending, not only the ones
-      ' this method writes, so that folder serves as scratch space for the attachments.
-      For Each archivo As String In System.IO.Directory.GetFiles(Engine.UI.ExpertisApp.Path, "*.pdf")
-         System.IO.File.Delete(archivo)
-      Next
-
       ' The company data fills the subject and the signature. Only the first row is read, so this
       ' call must return at least one row.
       dtEmpresa = Engine.UI.ExpertisApp.ExecuteTask(Of Object, DataTable)(AddressOf Business.Negocio.DatosEmpresa.FilterSinLogos, Nothing)
@@ -247,6 +241,8 @@ Public Class MntoPrintAV
 
          Data.Mails(cont).Mensaje = Cuerpo
 
+         ' A file left from an earlier run under the note's name is removed before the export.
+         System.IO.File.Delete(Engine.UI.ExpertisApp.Path & "\" & dvr("NAlbaran") & ".pdf")
          'Comprobamos si hay que imprimir con valorados o sin valorados
          If dvr.Item("AlbaranValorado") = False Then
             'En esta variable se imprime el Albarán que no tiene sus importes cargados
@@ -290,11 +286,11 @@ Public Class MntoPrintAV
       Next
 
       ' All mails go out in one call, once every PDF has been exported. The files are deleted only
-      ' after this returns.
+      ' after this returns, and only those exported above: other PDFs of the folder stay.
       EnviarMails = FactElecCorreo.Correos.SendMail(Data)
 
-      For Each archivo As String In System.IO.Directory.GetFiles(Engine.UI.ExpertisApp.Path, "*.pdf")
-         System.IO.File.Delete(archivo)
+      For Each mail As Cyrinex.Expertis.Business.General.EmailInfo In Data.Mails
+         System.IO.File.Delete(mail.FicheroAdjunto)
       Next
 
    End Function
