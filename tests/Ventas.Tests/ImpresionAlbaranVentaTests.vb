@@ -62,4 +62,26 @@
         StringAssert.Contains("no tienen un mail asociado", textos(1))
     End Sub
 
+    ' A mail run removes the notes' PDFs it wrote, and no other PDF of the program's folder.
+    <Test()> Public Sub EnviarMailNoBorraOtrosPdfDeLaCarpeta()
+        ' The notes' mail account, at a local port nothing listens on: the mail is not sent.
+        Dim cuentas As New Correos
+        Dim cuenta As DataTable = cuentas.AddNewForm()
+        cuenta.Rows(0)("Entidad") = "AlbaranVentaCabecera" : cuenta.Rows(0)("SmtpServer") = "localhost" : cuenta.Rows(0)("PortServer") = 9
+        cuenta.Rows(0)("Correo") = "albaranes@empresa.local"
+        cuentas.Update(cuenta)
+        Dim otro As String = IO.Path.Combine(ExpertisApp.Path, "Catalogo.pdf")
+        IO.File.WriteAllText(otro, "%PDF-1.4")
+        Try
+            Dim form As CIMnto = Buscar()
+            Pantallas.Marcar(form, "NAlbaran", "AV113-1")
+            Dim textos As List(Of String) = Pantallas.Accion(form, "Enviar Mail", Function(f As Form, t As String) If(t IsNot Nothing AndAlso t.StartsWith("Se procederá"), DialogResult.Yes, DialogResult.OK))
+            Assert.IsTrue(textos.Contains("Introduzca Contraseña/Usuario"), String.Join(" | ", textos))
+            Assert.IsTrue(IO.File.Exists(otro), String.Join(" | ", textos))
+        Finally
+            IO.File.Delete(otro)
+            cuentas.Delete(cuentas.Filter(New StringFilterItem("Correo", "albaranes@empresa.local")))
+        End Try
+    End Sub
+
 End Class
