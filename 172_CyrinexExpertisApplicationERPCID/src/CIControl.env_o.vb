@@ -96,13 +96,13 @@ Public Class CIControl
 
     Public Sub AddRow(ByVal Row As Row)
         If Row Is Nothing Then Exit Sub
+        If Len(Row.Key) <> 0 Then
+            htRows.Add(Row.Key, Row)
+        End If
         ReDim Preserve Me.Rows(Me.Rows.Length)
         Row.mIndex = Me.Rows.Length - 1
         Me.Rows(Me.Rows.Length - 1) = Row
         If Me.CanPaint Then Me.Refresh()
-        If Len(Row.Key) <> 0 Then
-            htRows.Add(Row.Key, Row)
-        End If
     End Sub
 
     Public Function AddItem(ByVal Value As Double, ByVal StrCap As String, ByVal ColIndex As Integer, ByVal RowIndex As Integer, ByVal Level As Integer, ByVal Color As Color, ByVal IconRow As Integer) As CellItem
