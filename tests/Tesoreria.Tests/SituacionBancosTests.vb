@@ -51,6 +51,16 @@
         Assert.AreEqual(New String() {"300"}, Ayudas.Columna(form.Grid, "SaldoA").ToArray())
     End Sub
 
+    ' Only an upper bound: the lines up to 200 either way, not the collection of 500.
+    <Test()> Public Sub CIExtractosFiltraSoloPorImporteHasta()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIEXTRACTOS"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "fwiIdEjercicio").Text = "TESACT"
+        Ayudas.Control(Of AdvSearch)(form, "fwiIdCuenta").Text = "572000001"
+        Ayudas.Valor(form, "fwiImporteHasta", 200)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.AreEqual(New String() {"1490004", "1490005"}, Ayudas.Columna(form.Grid, "IDApunte").ToArray())
+    End Sub
+
     Private Shared Function Saldo(ByVal data As DiarioContable.DataRecuperarSaldoCuentaEnEjercicio) As DataTable
         Return ExpertisApp.ExecuteTask(Of DiarioContable.DataRecuperarSaldoCuentaEnEjercicio, DataTable)(AddressOf DiarioContable.RecuperarSaldoCuentaEnEjercicio, data)
     End Function
