@@ -57,6 +57,21 @@
         GuardarEnRejilla("MNTOMODFACTORING", New ModeloFactoring, "Tipo", "FACTES", "Tipo", "FACTMP", "Descripcion", "Modelo nuevo TES")
     End Sub
 
+    ' A saved model's description is changed in the grid: its own row is no duplicate of its code.
+    <Test()> Public Sub MntoModeloFactoringCambiaLaDescripcionDeUnModelo()
+        Dim form As GridMnto = DirectCast(Ayudas.Abrir("MNTOMODFACTORING"), GridMnto)
+        Dim bo As New ModeloFactoring
+        Try
+            Ayudas.SinMensajes(Sub() Ayudas.Escribir(form.Grid, Ayudas.Fila(form.Grid, "Tipo", "FACTES"), "Descripcion", "Factoring TES cambiado"))
+            Ayudas.SinMensajes(Sub() form.UpdateData())
+            Assert.AreEqual("Factoring TES cambiado", bo.SelOnPrimaryKey("FACTES").Rows(0)("Descripcion"))
+        Finally
+            Dim dt As DataTable = bo.SelOnPrimaryKey("FACTES")
+            dt.Rows(0)("Descripcion") = "Factoring TES"
+            bo.Update(dt)
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoConceptosComunesGuardaUnConcepto()
         GuardarEnRejilla("MNTOCONCCOMUNES", New Cyrinex.Expertis.Business.Financiero.CSB43ConceptoComun, "IDConceptoComun", "T1",
                          "IDConceptoComun", "T9", "DescConceptoComun", "Concepto nuevo TES", "IDTipoApunte", 0, "CContableContrapartida", "626000001")
