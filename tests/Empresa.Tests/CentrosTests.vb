@@ -54,6 +54,26 @@
         End Try
     End Sub
 
+    ' Deleting the rate in force takes it out of the totals at once.
+    <Test()> Public Sub BorrarLaTasaEnVigorLaQuitaDeLosTotales()
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("CENTRO"), SimpleMnto)
+        Try
+            form.NavigateToPrimaryKey(New Object() {"C158A"})
+            Application.DoEvents()
+            Dim tasas As Grid = Campo(Of Grid)(form, "jngTasa")
+            tasas.Row = Columna(tasas, "IDTasa").IndexOf("T158MAQ")
+            Using DatosEmpresaTests.Responder(DialogResult.Yes)
+                tasas.Delete()
+            End Using
+            Application.DoEvents()
+            Assert.AreEqual(0, CDbl(Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "FwiTotalEjecucion").Value))
+            Assert.AreEqual(0, CDbl(Campo(Of Cyrinex.Expertis.Engine.UI.NumericTextBox)(form, "fwiTotalMOD").Value))
+        Finally
+            form.CancelEdit()
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ' A subcontractor's centre shows its suppliers instead of its rates, and it can't be saved
     ' without a main supplier.
     <Test()> Public Sub UnCentroSubcontratistaNoSeGuardaSinProveedorPrincipal()
