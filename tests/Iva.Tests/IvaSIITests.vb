@@ -67,4 +67,13 @@
         CollectionAssert.DoesNotContain(enviar(Cyrinex.Expertis.Business.BusinessEnum.enumBoolean.No), "FV151-1")
     End Sub
 
+    ' A tax code chosen from its list is taken: the box is left with no "only list data" message.
+    <Test()> Public Sub IvaVentaAceptaUnCodigoDeLaLista()
+        Dim form As CIMntoBase = DirectCast(Pantallas.Abrir("CIIVAVENTA"), CIMntoBase)
+        Dim combo As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboTaxCode")
+        combo.SelectedIndex = 0
+        Pantallas.SinMensajes(Sub() Pantallas.Salir(combo))
+        Assert.AreEqual(0, combo.SelectedIndex)
+    End Sub
+
 End Class
