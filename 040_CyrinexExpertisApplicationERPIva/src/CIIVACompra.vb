@@ -198,21 +198,22 @@ Partial Public Class CIIVACompra
         Dim idTiposClaveRE As String
         idTiposClaveRE = ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String) _
             (AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.ClaveRegimenEspecial)
-        ' Option Compare Text makes this IDLista comparison case-insensitive. CopyToDataTable
-        ' throws when no row matches, so the code list must hold at least one row for this list
-        ' id.
-        Dim dtClaveRE As DataTable = (From reg As DataRow In dt.AsEnumerable() _
+        ' Option Compare Text makes this IDLista comparison case-insensitive. A list with no
+        ' rows leaves its dropdown empty.
+        Dim qryClaveRE As IEnumerable(Of DataRow) = From reg As DataRow In dt.AsEnumerable() _
                 Where Not reg.IsNull("IDLista") AndAlso reg.Item("IDLista") = idTiposClaveRE _
-                Select reg).CopyToDataTable
+                Select reg
+        Dim dtClaveRE As DataTable = If(qryClaveRE.Any(), qryClaveRE.CopyToDataTable, dt.Clone())
         Me.GridIVA.Columns("IDClaveRegimenEspecial").DropDown.SetDataBinding(dtClaveRE, Nothing)
         Me.GridBasesImponibles.Columns("IDClaveRegimenEspecial").DropDown.SetDataBinding(dtClaveRE, Nothing)
 
         Dim idTiposClaveTF As String
         idTiposClaveTF = ExpertisApp.ExecuteTask(Of enumSIIListaCodigos, String) _
             (AddressOf SIIGeneral.GetIDLista, enumSIIListaCodigos.ClaveTipoFactura)
-        Dim dtClaveTF As DataTable = (From reg As DataRow In dt.AsEnumerable() _
+        Dim qryClaveTF As IEnumerable(Of DataRow) = From reg As DataRow In dt.AsEnumerable() _
                 Where Not reg.IsNull("IDLista") AndAlso reg.Item("IDLista") = idTiposClaveTF _
-                Select reg).CopyToDataTable
+                Select reg
+        Dim dtClaveTF As DataTable = If(qryClaveTF.Any(), qryClaveTF.CopyToDataTable, dt.Clone())
         Me.GridIVA.Columns("IDClaveTipoFactura").DropDown.SetDataBinding(dtClaveTF, Nothing)
         Me.GridBasesImponibles.Columns("IDClaveTipoFactura").DropDown.SetDataBinding(dtClaveTF, Nothing)
 
