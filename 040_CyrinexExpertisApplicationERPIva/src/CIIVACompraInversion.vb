@@ -355,6 +355,7 @@ Public Class CIIVACompraInversion
             FTmp = New frmIvas(True)
             FTmp.FilterCriteria = New NumberFilterItem("IDFactura", FilterOperator.Equal, Grid.GetValue("IDFactura"))
             FTmp.ShowDialog()
+            FTmp.Dispose()
         End If
     End Sub
 
