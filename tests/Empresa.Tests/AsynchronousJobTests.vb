@@ -56,6 +56,31 @@
         End Try
     End Sub
 
+    ' Left open, the manager follows the jobs by itself: a job that starts running shows so.
+    <Test()> Public Sub JobManagerAbiertoMuestraUnaTareaQueEmpiezaAEjecutarse()
+        Dim form As CIMnto = DirectCast(ShellSession.OpenProgram("JOBMANAGER"), CIMnto)
+        Dim id As String = "1a000000-0000-0000-0000-000000000001"
+        Try
+            SeleccionarTarea(form.Grid, Pendiente)
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                Cyrinex.Expertis.Engine.DAL.AdminData.Execute("UPDATE xJob SET JobState = 1 WHERE IDJob = '" & id & "'", useSystemDB:=True)
+            End Using
+            Dim hasta As Date = Now.AddSeconds(10)
+            Dim estado As Integer
+            Do
+                Application.DoEvents()
+                Threading.Thread.Sleep(100)
+                estado = CInt(form.Grid.GetRow(Tareas(form.Grid).IndexOf(Pendiente)).Cells("JobState").Value)
+            Loop Until estado = 1 OrElse Now > hasta
+            Assert.AreEqual(1, estado)
+        Finally
+            Using Expertis.TestSupport.TestSession.EnterCall()
+                Cyrinex.Expertis.Engine.DAL.AdminData.Execute("UPDATE xJob SET JobState = 0 WHERE IDJob = '" & id & "'", useSystemDB:=True)
+            End Using
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ' Pending: never run; finished: run and not running (JobState <> 1); running: JobState 1.
     ' Priorities: high 4, normal 2, low 0.
     <Test()> Public Sub JobManagerFiltraPorEjecucionYPrioridad()
