@@ -415,6 +415,16 @@ Public Class MntoCuadroMando
         Me.TableMain.Controls.Clear()
         Me.TableMain.ResumeLayout()
     End Sub
+
+    ''' <summary>Clears the table and disposes the controls it held.</summary>
+    Private Sub DisposeControls()
+        Dim CtrlsAnteriores(Me.TableMain.Controls.Count - 1) As Control
+        Me.TableMain.Controls.CopyTo(CtrlsAnteriores, 0)
+        Me.TableMain.Controls.Clear()
+        For Each CtrlAnterior As Control In CtrlsAnteriores
+            CtrlAnterior.Dispose()
+        Next
+    End Sub
     
     ''' <summary>
     ''' Raised by a child control with its cell. This removes whatever control occupies that cell
@@ -842,12 +852,7 @@ Public Class MntoCuadroMando
             Me.CmdListConfig.Commands.Clear()
             Me.CmdTextConfig.ControlValue = Nothing
             Me.FrmCuadroMando.Text = "Cuadro de Mando: "
-            Dim CtrlsAnteriores(Me.TableMain.Controls.Count - 1) As Control
-            Me.TableMain.Controls.CopyTo(CtrlsAnteriores, 0)
-            Me.TableMain.Controls.Clear()
-            For Each CtrlAnterior As Control In CtrlsAnteriores
-                CtrlAnterior.Dispose()
-            Next
+            Me.DisposeControls()
             Me.NumCols.Value = 5
             Me.NumRows.Value = 5
             Me.SetColumnAndRows(Convert.ToInt32(Me.NumCols.Value), Convert.ToInt32(Me.NumRows.Value))
@@ -896,12 +901,7 @@ Public Class MntoCuadroMando
 
         ' If no row matches the ID, the current table and grid size are left unchanged.
         If Me.DrConfig.Length() > 0 Then
-            Dim CtrlsAnteriores(Me.TableMain.Controls.Count - 1) As Control
-            Me.TableMain.Controls.CopyTo(CtrlsAnteriores, 0)
-            Me.TableMain.Controls.Clear()
-            For Each CtrlAnterior As Control In CtrlsAnteriores
-                CtrlAnterior.Dispose()
-            Next
+            Me.DisposeControls()
 
             Me.NumCols.Value = Me.DrConfig(0)("Cols")
             Me.NumRows.Value = Me.DrConfig(0)("Rows")
