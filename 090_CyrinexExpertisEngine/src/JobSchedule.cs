@@ -55,7 +55,7 @@ namespace Cyrinex.Expertis.Engine {
         public JobState State;
     }
 
-    // JobState and JobSchedule also stand in JobSchedule.2.cs; that copy builds (its JobSchedule
+    // JobState and JobSchedule also stand in JobScheduleTypes.cs; that copy builds (its JobSchedule
     // carries the schedule AdminData stores, its JobState the values xJob.JobState holds: 1 running).
 #if JOBSCHEDULE_FIRST_COPY
     /// <summary>
