@@ -77,7 +77,7 @@
 
     ''' <summary>
     ''' Checked again once the duplicated row is put right, the row it duplicated is not compared with
-    ''' the code the later row had in the previous check (issue 93).
+    ''' the code the later row had in the previous check.
     ''' </summary>
     <Test()> Public Sub ChequearTrasCorregirUnDuplicadoNoMarcaLaFilaAnterior()
         Dim form As CIMnto = DirectCast(Pantallas.Abrir("BDGIMPORTART"), CIMnto)

@@ -1,4 +1,4 @@
-' 005/008: grids' actions that open the record of their row by a column their layout holds hidden (issue 55).
+' 005/008: grids' actions that open the record of their row by a column their layout holds hidden.
 Partial Public Class BodegaMaestrosTests
 
     ''' <summary>The stay cost line of N095 opens its wine's cost breakdown (BDGCOSTE, N94B's wine); the notebook

@@ -62,7 +62,7 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
-    ''' <summary>"Abrir Codificación" opens the articles' coding (MNTOCODART) on the row's coding scheme (issue 41).</summary>
+    ''' <summary>"Abrir Codificación" opens the articles' coding (MNTOCODART) on the row's coding scheme.</summary>
     <Test()> Public Sub AltaArticuloAbreLaCodificacionDeLaFila()
         Dim form As CIMnto = AltaArticulo("V080")
         Try

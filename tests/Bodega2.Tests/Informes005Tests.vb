@@ -1,4 +1,4 @@
-' 005 Bodega: the reports of issue 46 printed from the screens' print commands: the intakes' list with
+' 005 Bodega: the reports printed from the screens' print commands: the intakes' list with
 ' the query's dates as formulas, the planned operations by the ticked or current plan, the farm works
 ' ticked, and the intake's pallets' ticket a row a pallet.
 Partial Public Class BodegaMaestrosTests

@@ -1,5 +1,5 @@
 ' 008 BdgCuadernoCampoEstatal: the holding's logbook report (CUADEXPL) printed from its print command:
-' the logbook's own and each of its subreports' rows are the current logbook's (issue 46).
+' the logbook's own and each of its subreports' rows are the current logbook's.
 Partial Public Class CuadernoCampoTests
 
     <Test()> Public Sub InformeCuadernoDeExplotacionFiltradoPorElCuaderno()

@@ -78,7 +78,7 @@ Partial Public Class CalidadPantallasTests
     ''' <summary>
     ''' The detail of the rating, over this year's notes: the late note, its line's article and the
     ''' criterion it was rated by with its demerit (5), which is not the parameter's (1), so the note is
-    ''' red (issue 68).
+    ''' red.
     ''' </summary>
     <Test()> Public Sub ProveedorValoracionDetallaLosDemeritosDeLosAlbaranes()
         Dim form As CIMntoBase = DirectCast(Abrir("PROVVALORACION"), CIMntoBase)

@@ -251,7 +251,7 @@
     End Sub
 
     ' The supplier rejections of the incident, supplier and item asked for (text keys); "Abrir Incidencias
-    ' Proveedor" opens the incident (MCINCEXT) (issue 55).
+    ' Proveedor" opens the incident (MCINCEXT).
     <Test()> Public Sub RechazosProveedorFiltraYAbreLaIncidencia()
         Dim form As CIMnto = DirectCast(Abrir("CIRECHPROV"), CIMnto)
         Try

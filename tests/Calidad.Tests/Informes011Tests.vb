@@ -1,4 +1,4 @@
-' 011 Calidad: the reports its screens print reach the report viewer (issue 46): the customer's
+' 011 Calidad: the reports its screens print reach the report viewer: the customer's
 ' incidents by article and their causes bound to the tables CINUMINCCLI's query filled, and the
 ' monthly reports that PARTEMENSRECL's and PARTERECHAZOS' actions open by what is typed.
 <TestFixture()> Public Class Informes011Tests

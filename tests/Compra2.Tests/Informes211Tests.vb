@@ -1,5 +1,5 @@
 ' 211 OfertaCompra: the request for offers that CONSOFCOMP's "Mandar Oferta Agrupada por E-Mail" exports for
-' each supplier with a mail, bound to the checked lines sent to it (issue 46). One Shell session.
+' each supplier with a mail, bound to the checked lines sent to it. One Shell session.
 <TestFixture()> Public Class Informes211Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

@@ -80,7 +80,7 @@
     End Sub
 
     ' A supplier typed on the offer's new line is looked up in its search (vProveedorMoneda), which gives
-    ' the line its name (issue 68).
+    ' the line its name.
     <Test()> Public Sub ElProveedorEscritoEnUnaLineaNuevaLeDaSuNombre()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MNTOOFCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Try
@@ -104,7 +104,7 @@
     End Sub
 
     ' A line of the offer still in progress (O211-0002) is not awarded: its notice of non-acceptance
-    ' is asked about first, and answering No prints none (issue 95).
+    ' is asked about first, and answering No prints none.
     <Test()> Public Sub LaNoAceptacionDeUnaOfertaSinAdjudicarSePreguntaAntes()
         Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("CONSOFCOMP"), Cyrinex.Expertis.Engine.UI.CIMnto)
         Try

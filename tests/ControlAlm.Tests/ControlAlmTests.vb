@@ -182,7 +182,7 @@
 
     ''' <summary>
     ''' A bar code of no item, read after an item was loaded, says so and clears that item, so no count
-    ''' can go to it (issue 93).
+    ''' can go to it.
     ''' </summary>
     <Test()> Public Sub UnCodigoDeBarrasDesconocidoLimpiaElArticuloAnterior()
         Escribir(TxtCodigoBarras, "8412345000011")
@@ -195,7 +195,7 @@
         Assert.AreEqual(String.Empty, TxtAlmacen.Text)
     End Sub
 
-    ''' <summary>An item code typed after a bar code was read is the item looked up, not the bar code's (issue 93).</summary>
+    ''' <summary>An item code typed after a bar code was read is the item looked up, not the bar code's.</summary>
     <Test()> Public Sub UnArticuloTecleadoTrasElCodigoDeBarrasEsElQueSeBusca()
         Escribir(TxtCodigoBarras, "8412345000011")
         Escribir(TxtArticulo, "C122-LOTE")

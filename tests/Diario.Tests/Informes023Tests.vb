@@ -1,8 +1,8 @@
 ' 023 Diario: the accumulated balances of an account print what the query shows, with the year's and
-' the account's names and the currencies' decimals (issue 46). The chart of accounts MEJERCONT opens on
-' its year prints the accounts of the range and levels its pre-print dialog gives (issue 69). The budgets
-' by account print their budget through their print dialog (issue 67), and beside it the journal's
-' balances when comparative (issue 73).
+' the account's names and the currencies' decimals. The chart of accounts MEJERCONT opens on
+' its year prints the accounts of the range and levels its pre-print dialog gives. The budgets
+' by account print their budget through their print dialog, and beside it the journal's
+' balances when comparative.
 <TestFixture()> Public Class Informes023Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

@@ -23,7 +23,7 @@
         Assert.IsEmpty(errores)
     End Sub
     ' The salesperson's "Abrir Calendario Vendedor" opens the salespeople's calendar (CALVEND) on the
-    ' operator it hands on (issue 41).
+    ' operator it hands on.
     <Test()> Public Sub ElVendedorAbreSuCalendario()
         Try
             Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("VENDEDOR"), SimpleMnto)
@@ -35,7 +35,7 @@
             Pantallas.Cerrar()
         End Try
     End Sub
-    ' CIEMPRESAS' "Abrir Cuenta" opens the company of the grid's row in MNTEMPRESA (issue 55).
+    ' CIEMPRESAS' "Abrir Cuenta" opens the company of the grid's row in MNTEMPRESA.
     <Test()> Public Sub AbrirCuentaAbreLaEmpresaDeLaFila()
         Try
             Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIEMPRESAS"), CIMnto)
@@ -51,7 +51,7 @@
     ' A town picked in the company's town search (its country and postal code, which narrow the search,
     ' cleared first) fills its postal code, country and province, and a postal code picked in the
     ' salesperson's search fills his town, country and province: the towns' search gives each town's
-    ' province (DescProvincia) (issue 61).
+    ' province (DescProvincia).
     <Test()> Public Sub LaPoblacionElegidaDaCodigoPostalPaisYProvincia()
         Try
             Dim empresa As SimpleMnto = DirectCast(Pantallas.Abrir("MNTEMPRESA"), SimpleMnto)
@@ -81,7 +81,7 @@
         End Try
     End Sub
     ' A campaign's notes edited only in letter case are written back: the comparison is ordinal
-    ' despite the file's Option Compare Text (issue 87).
+    ' despite the file's Option Compare Text.
     <Test()> Public Sub LasNotasCambiadasSoloEnMayusculasSeGuardan()
         Try
             Dim campana As SimpleMnto = DirectCast(Pantallas.Abrir("CAMPANA"), SimpleMnto)

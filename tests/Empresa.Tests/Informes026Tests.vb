@@ -1,5 +1,5 @@
 ' 026 Empresa: CIEMPRESAS' "Generar Etiquetas" prints the ticked accounts' address labels from the
-' sheet's position picked in its dialog; CIEMPAVANZADAS' mass mail lists the mails not sent (issue 46).
+' sheet's position picked in its dialog; CIEMPAVANZADAS' mass mail lists the mails not sent.
 <TestFixture()> Public Class Informes026Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

@@ -62,7 +62,7 @@
 
     ''' <summary>
     ''' An invoice with only its Facturae XML: removing its electronic invoice deletes the XML file and
-    ''' clears its path (issue 87).
+    ''' clears its path.
     ''' </summary>
     <Test()> Public Sub ImpresionFacturas_QuitaLaFacturaElectronicaXML()
         Dim fichero As String = Path.Combine(Carpeta, "10042026_FV032-0002.xml")

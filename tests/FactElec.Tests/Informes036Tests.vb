@@ -1,6 +1,6 @@
 ' 036 ImpresionFacturasVenta: MNTPRINTFV lists the DAA print (BDGDAAALL), whose handler prints in
-' its place the excise models of the ticked invoices' DAAs (issue 46), and the electronic invoice
-' (IFVELEC), printed for the ticked invoices through the auxiliary table (issue 52).
+' its place the excise models of the ticked invoices' DAAs, and the electronic invoice
+' (IFVELEC), printed for the ticked invoices through the auxiliary table.
 <TestFixture()> Public Class Informes036Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

@@ -207,7 +207,7 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
     End Sub
 
     ' The invoice's EDI file of a model whose rows end in a carriage return only (Retorno): each line
-    ' ends in a lone CR (issue 87).
+    ' ends in a lone CR.
     <Test()> Public Sub UnaFacturaEDIConRetornoTerminaSusLineasEnCR()
         Dim modelo As New FicherosModelo
         Dim dtm As DataTable = modelo.SelOnPrimaryKey("FVEDI")
@@ -322,7 +322,7 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
         bo.Delete(cab)
     End Sub
 
-    ' A header file that ends in a blank line: the headers before it are stored (issue 95).
+    ' A header file that ends in a blank line: the headers before it are stored.
     <Test()> Public Sub UnaLineaEnBlancoEnLasCabecerasNoDetieneLaLectura()
         Dim datos As New dataFicheros
         datos.formato = enumFormatosEDI.Expertis
@@ -338,7 +338,7 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
     End Sub
 
     ' A line with an EAN only, that no article of the customer has: the article whose barcode it
-    ' is (issue 95).
+    ' is.
     <Test()> Public Sub UnaLineaSinDUN14TomaElArticuloDeSuCodigoDeBarras()
         Dim articulos As New Articulo
         Dim art As DataTable = articulos.SelOnPrimaryKey("EDI-ART")
@@ -365,7 +365,7 @@ Imports Cyrinex.Expertis.Application.ERP.GestionEDI
     End Sub
 
     ' A header whose receiver is unknown, with a line found by the customer's reference: the
-    ' header's error is on it once (issue 95).
+    ' header's error is on it once.
     <Test()> Public Sub ElErrorDeLaCabeceraNoSeRepitePorSusLineas()
         Dim datos As New dataFicheros
         datos.formato = enumFormatosEDI.Expertis

@@ -32,7 +32,7 @@
     End Sub
 
     ' A flat file whose lines end in a lone CR and whose last line holds the #VARIABLE# marker with
-    ' no lines after it (General.CrearFichero): each line once, the marker emptied (issue 87).
+    ' no lines after it (General.CrearFichero): each line once, the marker emptied.
     <Test()> Public Sub ElFicheroConRetornoDeCarroYVariableAlFinalEscribeCadaLineaUnaVez()
         Dim carpeta As String = Path.Combine(Path.GetTempPath(), "fich_" & Guid.NewGuid().ToString("N"))
         Try

@@ -1,5 +1,5 @@
 ' 034 GeneracionFicheros: MNTOGENCARTAS347's "Enviar Carta 347 por E-Mail" exports the letter
-' (GENCARTA347) of each ticked party of the year's 347 declaration to its PDF (issue 46).
+' (GENCARTA347) of each ticked party of the year's 347 declaration to its PDF.
 <TestFixture()> Public Class Informes034Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

@@ -449,7 +449,7 @@
 
     ''' <summary>
     ''' "Dar Baja parcial" of INM-EL1, never depreciated, with a write-off of 100 today: the dialog refuses it
-    ''' until the element is depreciated (issue 87).
+    ''' until the element is depreciated.
     ''' </summary>
     <Test()> Public Sub UnaBajaParcialDeUnElementoSinAmortizarSeNiega()
         Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
@@ -507,7 +507,7 @@
 
     ''' <summary>
     ''' Two elements made in INVFACCOMPRA to replace INM-EL4 and INM-EL5, both written off today: the
-    ''' write-off of both opens in CISIMUCONT on that date (issue 87).
+    ''' write-off of both opens in CISIMUCONT on that date.
     ''' </summary>
     <Test()> Public Sub DosElementosQueSustituyenAOtrosAbrenLaBajaDeAmbos()
         Dim form As CIMnto = Consulta("INVFACCOMPRA")

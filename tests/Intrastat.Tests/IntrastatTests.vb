@@ -128,7 +128,7 @@ Imports System.IO
         CollectionAssert.AreEqual({"FI038-0001", "FI038-0001"}, (From r As DataRow In datos.Rows Select CStr(r("NFactura"))).ToArray())
     End Sub
 
-    ''' <summary>A model whose lines end in a lone CR writes each line with CR alone (issue 87).</summary>
+    ''' <summary>A model whose lines end in a lone CR writes each line with CR alone.</summary>
     <Test()> Public Sub UnModeloConRetornoDeCarroTerminaCadaLineaEnCR()
         Dim datos As New Cyrinex.Expertis.Business.Ficheros.FicherosModeloDetalle.EstDatosFichero
         datos.DtDatos = New DataTable

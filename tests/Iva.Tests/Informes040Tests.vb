@@ -1,6 +1,6 @@
 ' 040 IvaCompra: CIIVACINVERSION's print opens its VAT report dialog and prints, as a list, the
 ' investment goods' purchase VAT listing (IVACLT) by the screen's filter, with the dialog's title and
-' the currency's decimals (issue 46).
+' the currency's decimals.
 <TestFixture()> Public Class Informes040Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

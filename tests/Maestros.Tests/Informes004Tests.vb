@@ -1,5 +1,5 @@
 ' 004 MntoCopiaRutaEstructura: the structure reports printed from its print command on C4-MESA (structure
-' E1: a board and 4 legs), each bound by the screen to the rows it reads (issue 46).
+' E1: a board and 4 legs), each bound by the screen to the rows it reads.
 <TestFixture()> Public Class Informes004Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

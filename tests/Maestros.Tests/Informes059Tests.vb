@@ -1,4 +1,4 @@
-' 059 Tarifa: the rate's listing (LTA) from MTAR's print command (issue 46): its handler selects the
+' 059 Tarifa: the rate's listing (LTA) from MTAR's print command: its handler selects the
 ' rate shown and the screen's article criteria. One Shell session.
 <TestFixture()> Public Class Informes059Tests
 

@@ -1,5 +1,5 @@
 ' 003 Alquiler: the service order (LODS) printed from the rental's print command: the screen binds the
-' rows of its chosen work (issue 46).
+' rows of its chosen work.
 <TestFixture()> Public Class Informes003Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

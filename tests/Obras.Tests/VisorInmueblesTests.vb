@@ -141,7 +141,7 @@
     End Sub
 
     ' An area left transparent (colour 0) is outlined thin; an area painted after it keeps its outline 2
-    ' wide, so the outline reaches the pixel outside its edge (issue 93).
+    ' wide, so the outline reaches the pixel outside its edge.
     <Test()> Public Sub UnAreaTransparenteNoAdelgazaElContornoDeLasSiguientes()
         Dim grf As New Cyrinex.Expertis.Application.ERP.VisorInmuebles.Grafo
         For Each r As System.Drawing.Rectangle In {New System.Drawing.Rectangle(10, 10, 40, 40), New System.Drawing.Rectangle(100, 10, 40, 40)}

@@ -192,7 +192,7 @@ Imports Ol = Microsoft.Office.Interop.Outlook
         End Try
     End Sub
 
-    ' The projects' screen (044's MGEO) holds the tasks' synchronisation as its action row (issue 41).
+    ' The projects' screen (044's MGEO) holds the tasks' synchronisation as its action row.
     <Test()> Public Sub LosProyectosSincronizanSusTareasDesdeSuAccion()
         Dim form As FormBase = Nothing
         Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("MGEO"), FormBase), DialogResult.OK)

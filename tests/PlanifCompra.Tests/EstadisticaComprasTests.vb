@@ -127,7 +127,7 @@
         End Try
     End Sub
 
-    ' Quantity, then amount again: the statistics total the amounts, not the quantities (issue 95).
+    ' Quantity, then amount again: the statistics total the amounts, not the quantities.
     <Test()> Public Sub EstadisticaFCAnosVuelveAlImporteTrasLaCantidad()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = AbrirConsulta("ESTFCANOS")
@@ -144,7 +144,7 @@
         End Try
     End Sub
 
-    ' The invoice range lookups find purchase invoices: from FC-P215-2 on, FC-P215-1 is left out (issue 95).
+    ' The invoice range lookups find purchase invoices: from FC-P215-2 on, FC-P215-1 is left out.
     <Test()> Public Sub EFCUnidadFiltraPorLaFacturaDeCompraElegida()
         Try
             Dim uni As Cyrinex.Expertis.Engine.UI.CIMnto = AbrirConsulta("ESTFCUNI")
@@ -159,7 +159,7 @@
         End Try
     End Sub
 
-    ' The delivery note lookup finds purchase delivery notes: AC-P215 gives its invoice line (issue 95).
+    ' The delivery note lookup finds purchase delivery notes: AC-P215 gives its invoice line.
     <Test()> Public Sub EFCDetalladaFiltraPorElAlbaranDeCompraElegido()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = AbrirConsulta("ESTFCDET")

@@ -1,4 +1,4 @@
-' 215 EstadisticaCompras: the purchase statistics' reports from their screens' print command (issue 46):
+' 215 EstadisticaCompras: the purchase statistics' reports from their screens' print command:
 ' the formulas and data each handler gives the report viewer. One Shell session.
 <TestFixture()> Public Class Informes215Tests
 

@@ -50,8 +50,7 @@
 
     ' The supplier's contract typed on a line of P046-0002 (db/app/seed/70_046_PedidoCompraBusquedas.sql)
     ' is found among the contracts of the supplier and article in force on the order's date with enough
-    ' left (vFrmPedidoCompraContratosArticulo), and the line takes its contract line, unit and price
-    ' (issue 68).
+    ' left (vFrmPedidoCompraContratosArticulo), and the line takes its contract line, unit and price.
     <Test()> Public Sub ElContratoDeLaLineaLeDaSuPrecio()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPEDC"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Try

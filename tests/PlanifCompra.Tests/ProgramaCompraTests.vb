@@ -45,7 +45,7 @@
 
     ' The work order typed on a line of PG046-1 (db/app/seed/70_046_PedidoCompraBusquedas.sql) is found
     ' among the operations of the orders of the line's article (vFrmSearchArticuloOrdenRuta), and the
-    ' line takes the order, its operation and sequence (issue 68).
+    ' line takes the order, its operation and sequence.
     <Test()> Public Sub LaOrdenDeFabricacionDeLaLineaLeDaSuOperacion()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MNTPROGCOMP"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Try

@@ -1,4 +1,4 @@
-' 045 work orders made from the screens that join the menu in issue 41: the pending lines of a sales
+' 045 work orders made from the screens that join the menu: the pending lines of a sales
 ' order (MntoGeneraOfDePedido, MGENOFPEDIDO) handed to the orders to create (MntoOrdenesACrear,
 ' MGOFSDC), and the components made in the factory of an order (MntoOFsComponentes, GENOFCOMP, as the
 ' order's screen opens it), each over its own article made in the factory.

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 
 ' 045 OrdenFabricacion: the reports its queries print from their print command and the order's series
 ' start control its operations' action prints, on the seeded order OF045-0001 (990450, started); the
-' order its record prints (issue 69).
+' order its record prints.
 <TestFixture()> Public Class Informes045Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

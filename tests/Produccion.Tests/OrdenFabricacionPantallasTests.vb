@@ -63,7 +63,7 @@
     ' A new order of the stool by its route R1 takes on saving the route's assembly step at P045C; the
     ' centre typed on that operation is looked up among the step's centre and its alternatives
     ' (vCentroRutayRutaAlternativo): the alternative bench, critical, makes the operation critical
-    ' (db/app/seed/70_045_CentroRutaAlternativo.sql) (issue 68).
+    ' (db/app/seed/70_045_CentroRutaAlternativo.sql).
     <Test()> Public Sub ElCentroAlternativoDeLaRutaHaceCriticaLaOperacion()
         Try
             Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MORDFABR"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
@@ -91,7 +91,7 @@
     ' Saving OF081-0001 from its screen writes it to the capture files of its polishing bench's capture
     ' type (081 TipoCaptura.CapturaDeDatos over vNegDatosOperacionesCapturaDatos): the order's header to
     ' the first file, its operation (sequence, bench, operation) to the second
-    ' (db/app/seed/70_081_CapturaDatos.sql) (issue 68).
+    ' (db/app/seed/70_081_CapturaDatos.sql).
     <Test()> Public Sub GuardarLaOrdenLaEscribeEnLosFicherosDeCapturaDeSuCentro()
         Dim tipo As New TipoCaptura
         Dim ficheros() As String = {IO.Path.GetTempFileName(), IO.Path.GetTempFileName()}
@@ -231,7 +231,7 @@
         End Try
     End Sub
 
-    ' The order's actions open, by the aliases the screen names (issue 41), the process control of the
+    ' The order's actions open, by the aliases the screen names, the process control of the
     ' order (MNTOCTRLPRO, filtered by its IDOrden) and its components' orders (GENOFCOMP, handed its
     ' IDOrden and NOrden).
     <Test()> Public Sub LaOrdenAbreSuControlDeProcesoYSusOrdenesDeComponentes()
@@ -269,7 +269,7 @@
     End Sub
 
     ' A work report with fewer good parts than a box holds gives one label of the parts it made: report
-    ' 990454 made 5 tables, and with 10 a box its label says 5 (issue 87).
+    ' 990454 made 5 tables, and with 10 a box its label says 5.
     <Test()> Public Sub LaEtiquetaDeUnParteConMenosPiezasQueLaCajaLlevaSuCantidad()
         Dim impresora As New Cyrinex.Expertis.Application.ERP.OrdenFabricacion.Impresora(990454)
         impresora.PiezasCaja = 10

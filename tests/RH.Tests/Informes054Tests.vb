@@ -1,4 +1,4 @@
-' 054 RH: the listings the RH enquiry screens print from their print command (issue 46): what each
+' 054 RH: the listings the RH enquiry screens print from their print command: what each
 ' screen's report handler gives the report viewer (its formulas, the grid's rows). One Shell session.
 <TestFixture()> Public Class Informes054Tests
 

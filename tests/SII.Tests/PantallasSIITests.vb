@@ -77,7 +77,7 @@ Imports Janus.Windows.GridEX
     End Sub
 
     ' A screen's "Consulta ... SII(Hacienda)" opens the agency's queries (CISIIESTADOS) on the tab of
-    ' its kind of records (issues 41, 43).
+    ' its kind of records.
     <Test()> Public Sub LaConsultaDeBienesInversionAbreLasConsultasSIIEnSuPestana()
         Dim form As FormBase = DirectCast(Pantallas.Abrir("CISIIBIENESINV"), FormBase)
         CollectionAssert.IsEmpty(Pantallas.Accion(form, "Consulta Bienes Inversión SII(Hacienda)", Function(f, t) DialogResult.OK))

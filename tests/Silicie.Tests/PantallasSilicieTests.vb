@@ -243,7 +243,7 @@
 
     ''' <summary>
     ''' "Abrir Tipos de ..." opens the master's own screen by the alias GeneralSilicie names (MTALB, MTIVA,
-    ''' MNTOTC; BDGTIPOOP on the row's operation type), which lists the row's type (issue 55).
+    ''' MNTOTC; BDGTIPOOP on the row's operation type), which lists the row's type.
     ''' </summary>
     <Test()> Public Sub LosTiposSilicieAbrenSuMaestro()
         For Each c As String() In {New String() {"BDGSILTALB", "Abrir Tipos de Albarán", "IDTipoAlbaran", "S066TA", "MTALB"},

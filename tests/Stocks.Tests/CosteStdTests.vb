@@ -1,6 +1,6 @@
 ' 125 CosteStd: the standard cost query (Stocks > Costes > Coste Estándar) and the article's standard
 ' cost record (Ficha de Coste Estándar), opened from their menu items; the last cost worked out down the
-' structure and its pass to standard; the record's print of the cost's breakdowns (issue 69).
+' structure and its pass to standard; the record's print of the cost's breakdowns.
 <TestFixture()> Public Class CosteStdTests
 
     <OneTimeSetUp()> Public Sub Abrir()

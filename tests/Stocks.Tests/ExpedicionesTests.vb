@@ -74,7 +74,7 @@
     End Sub
 
     ' A line's delivery address (its IDDireccionEnvio cell) opens the address's dialog: its data, not the
-    ' customer's default, and its warehouse, the customer's deposit (issue 68).
+    ' customer's default, and its warehouse, the customer's deposit.
     <Test()> Public Sub LaDireccionDeEnvioMuestraSuAlmacenDeDeposito()
         Dim form As CIMnto = Expediciones("EXPEDICIONES")
         form.Grid.Row = Ayudas.Fila(form.Grid, "IDLineaPedido", "991564")

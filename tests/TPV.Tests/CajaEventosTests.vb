@@ -1,4 +1,4 @@
-' 019 ControlCaja, issue 25's open points and the till's events: the till (TPV) opened from its menu
+' 019 ControlCaja, the till's open points and events: the till (TPV) opened from its menu
 ' row after its session dialog is filled, the cash count by sales (TPVARQUEOV) and its close, and
 ' the sales control's (TPVGV) seller and lines.
 <TestFixture()> Public Class CajaEventosTests

@@ -62,7 +62,7 @@ Imports Cyrinex.Expertis.Engine.UI
 
     ''' <summary>
     ''' A voucher ticket longer than a page prints page after page and ends: each page goes on from where
-    ''' the one before stopped, rather than starting the file again (issue 85).
+    ''' the one before stopped, rather than starting the file again.
     ''' </summary>
     <Test()> Public Sub TarjetasYValesImprimeUnValeLargoYTermina()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("TPVTARJETAS"), SimpleMnto)

@@ -1,4 +1,4 @@
-' 019 ControlCaja, issue 25's till sale: the till (TPV) opened from its menu row after its session
+' 019 ControlCaja, the till's sale: the till (TPV) opened from its menu row after its session
 ' dialog starts a sale of the shop's counter customer with the customer's price list; the delivery
 ' note's customer rule behind it.
 <TestFixture()> Public Class CajaVentaTpv2Tests

@@ -1,7 +1,7 @@
 Imports Cyrinex.Expertis.Engine.UI
 Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
 
-' 019 ControlCaja, issue 25's last jobs: an article read at the till (TPV) becomes a line with its
+' 019 ControlCaja, the till's last jobs: an article read at the till (TPV) becomes a line with its
 ' price, VAT and amount (077 AlbaranVentaLinea's rules); the till's orders (TPVPV) start an order of
 ' the till and price its lines the same way (077 PedidoVentaLinea's rules); closing the till lists
 ' its payment methods by name and closes the till's session.
@@ -35,7 +35,7 @@ Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
     ''' <summary>
     ''' A net-priced sale of two VAT types (21% with 5.2% surcharge, 10% with 1.4%) for a customer with
     ''' surcharge: 20 at each type totals 20 + 4.2 + 1.04 + 20 + 2 + 0.28 = 47.52, each type's surcharge
-    ''' counted once (issue 85).
+    ''' counted once.
     ''' </summary>
     <Test()> Public Sub CajaSumaUnaVezElRecargoDeCadaTipoDeIVA()
         Dim form As SimpleMnto = CajaVentaTpv2Tests.AbrirCaja("TPV")

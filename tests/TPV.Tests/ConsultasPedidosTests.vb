@@ -26,7 +26,7 @@
     End Sub
 
     ' Opened for an item (as the item's screen opens it), the query it runs at once keeps the default
-    ' filters: the attended line stays out (issue 93).
+    ' filters: the attended line stays out.
     <Test()> Public Sub ConsultaPVAbiertaParaUnArticuloDejaFueraLasAtendidas()
         Dim params As New Hashtable
         params("IDArticulo") = "CPV123-ART"

@@ -1,4 +1,4 @@
-' 019 ControlCaja: the reports the till's screens print reach the report viewer (issue 46): the cash
+' 019 ControlCaja: the reports the till's screens print reach the report viewer: the cash
 ' counts' reports filtered by their selection, the rates' listing and the transfer note bound to
 ' their views, and the till's invoice the invoice dialog prints on A4.
 <TestFixture()> Public Class Informes019Tests

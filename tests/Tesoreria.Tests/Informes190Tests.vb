@@ -1,5 +1,5 @@
 ' 190 TesoreriaContabilidad: the auditors' letter to a customer (CARTAUDICLIECAS, CARTAUDICLIEENG) from the
-' balance by date screens' print command (issue 46): the customer, the auditor of the parameters, the
+' balance by date screens' print command: the customer, the auditor of the parameters, the
 ' debt the screen lists and its pending items. One Shell session.
 <TestFixture()> Public Class Informes190Tests
 

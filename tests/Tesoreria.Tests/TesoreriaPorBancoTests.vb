@@ -2,7 +2,7 @@
 ' Previsión): balance, overdue and period payments and collections, remittances and what is left;
 ' the detail of a bank's payments, whose due date is changed and saved through it; the rule the
 ' screen rests on (BancoPropio.CalcularTesoreriaPorBanco) without overdue items and with an open
-' period; the treasury printed from its print command (issue 69).
+' period; the treasury printed from its print command.
 <TestFixture()> Public Class TesoreriaPorBancoTests
 
     <OneTimeSetUp()> Public Sub Abrir()

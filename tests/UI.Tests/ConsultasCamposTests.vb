@@ -1,4 +1,4 @@
-' The queries whose designers' layouts or code's filters named fields their views lacked (issue 64):
+' The queries whose designers' layouts or code's filters named fields their views lacked:
 ' once the query ran, each grid shows those fields, and each filter runs once filled.
 <TestFixture()> Public Class ConsultasCamposTests
 

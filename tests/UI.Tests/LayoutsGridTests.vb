@@ -1,5 +1,5 @@
-' The grids whose layouts showed their key alone, their check columns alone or fields their data lacks
-' (issue 56): once the query ran, or the screen shows a seeded record, each shows the fields it is for.
+' The grids whose layouts showed their key alone, their check columns alone or fields their data lacks:
+' once the query ran, or the screen shows a seeded record, each shows the fields it is for.
 <TestFixture()> Public Class LayoutsGridTests
 
     <OneTimeSetUp()> Public Sub Abrir()

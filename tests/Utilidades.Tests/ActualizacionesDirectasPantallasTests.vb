@@ -131,7 +131,7 @@
     End Sub
 
     ''' <summary>
-    ''' The DUA actions of the purchase invoices (issue 41), on an invoice that is itself a DUA invoice
+    ''' The DUA actions of the purchase invoices, on an invoice that is itself a DUA invoice
     ''' (its NReferencia) and holds no DUA: "Asociar Factura DUA" refuses it, "Desasociar Factura DUA"
     ''' says it has none.
     ''' </summary>
@@ -156,7 +156,7 @@
         End Try
     End Sub
 
-    ''' <summary>The declared suppliers' "Validar Documento Identificativo" checks the suppliers' documents and shows the log (issue 41).</summary>
+    ''' <summary>The declared suppliers' "Validar Documento Identificativo" checks the suppliers' documents and shows the log.</summary>
     <Test()> Public Sub LaAccionDeLosProveedoresMuestraElLogDeSusDocumentos()
         Dim form As CIMnto = DirectCast(ShellSession.OpenProgram("CIFICHPROV"), CIMnto)
         Try

@@ -95,7 +95,7 @@
         End Try
     End Sub
 
-    ' A code with an apostrophe is checked against the listed materials like any other and saved (issue 95).
+    ' A code with an apostrophe is checked against the listed materials like any other and saved.
     <Test()> Public Sub MntoEcoTipoMaterialGuardaUnCodigoConApostrofo()
         Dim form As GridMnto = DirectCast(Pantallas.Abrir("ECOTIPOMAT"), GridMnto)
         Try

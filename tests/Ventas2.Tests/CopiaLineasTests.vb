@@ -1,7 +1,7 @@
 ' 047 PedidoVenta and 077 Negocio: the sales order screen (MPED) copies whole lines of an order with
 ' Ctrl+C and pastes them with Ctrl+V into a new order, which hands them to ProcesoCopiaLineas.Copiar
 ' (vNegDatosCopiaPedidoVentaLinea); over the seeded order PV077-1 of customer CL077CLI, two lines of
-' two articles (db/app/seed/70_077_CopiaLineas.sql) (issue 68).
+' two articles (db/app/seed/70_077_CopiaLineas.sql).
 <TestFixture()> Public Class CopiaLineasTests
 
     <OneTimeSetUp()> Public Sub Abrir()

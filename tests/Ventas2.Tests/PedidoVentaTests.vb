@@ -129,7 +129,7 @@
     End Sub
 
     ' "Consulta Precios Albaranes" and "Consulta Precios Facturas" open the detailed statistics of sales
-    ' notes (EAVD) and invoices (DFVD) on the order's customer (issues 41, 43).
+    ' notes (EAVD) and invoices (DFVD) on the order's customer.
     <Test()> Public Sub LasConsultasDePreciosAbrenLasEstadisticasDelCliente()
         Try
             Dim form As SimpleMnto = Pedido(IDPedido)

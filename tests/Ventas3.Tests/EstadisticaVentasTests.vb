@@ -77,7 +77,7 @@
     End Sub
 
     ' A line of 10 chairs (200) that went out in two lots, 6 and 4, shows each lot with its share of the
-    ' line's amount, and the screen's totals count the line once: 10 chairs, 200 (issue 68).
+    ' line's amount, and the screen's totals count the line once: 10 chairs, 200.
     <Test()> Public Sub LosAlbaranesPorLoteRepartenElImporteDeLaLineaEntreSusLotes()
         Dim form As CIMnto = AbrirConsulta("ESTAVDETLOT")
         Pantallas.Campo(Of AdvSearch)(form, "fwiCliente").Text = "V142CLI"
@@ -98,7 +98,7 @@
         Assert.AreEqual(600, CDbl(form.Grid.GetRow(i).Cells("STotalLinea").Value))
     End Sub
 
-    ' Quantity, then net amount again: the statistics total the amounts, not the quantities (issue 95).
+    ' Quantity, then net amount again: the statistics total the amounts, not the quantities.
     <Test()> Public Sub EstadisticaAVAnosVuelveAlImporteTrasLaCantidad()
         Dim form As CIMnto = AbrirConsulta("ESTAVANOS")
         Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cboTipo").Value = "Cliente"

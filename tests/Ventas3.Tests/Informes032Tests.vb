@@ -1,4 +1,4 @@
-' 032 FacturaVenta: MFACTV's invoice certificates print the current invoice (issue 46).
+' 032 FacturaVenta: MFACTV's invoice certificates print the current invoice.
 <TestFixture()> Public Class Informes032Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

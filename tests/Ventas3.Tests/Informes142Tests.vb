@@ -1,4 +1,4 @@
-' 142 EstadisticaVentas: the sales statistics' reports from their screens' print command (issue 46): the
+' 142 EstadisticaVentas: the sales statistics' reports from their screens' print command: the
 ' parameters, formulas and data each handler gives the report viewer. One Shell session.
 <TestFixture()> Public Class Informes142Tests
 

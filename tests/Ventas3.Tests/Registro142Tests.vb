@@ -26,7 +26,7 @@
     End Sub
 
     ' In currency B the lines come from the currency-B view, as the report heading and the total's rounding
-    ' are in B; the components' detail is in currency A alone (issue 95).
+    ' are in B; the components' detail is in currency A alone.
     <Test()> Public Sub EFVDetalladaEnMonedaBConComponentesMuestraLaMonedaB()
         Dim form As CIMnto = Nothing
         Pantallas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("DFVD"), CIMnto))

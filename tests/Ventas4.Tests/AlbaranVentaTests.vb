@@ -130,7 +130,7 @@
         CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDLineaAlbaran"), "990023")
     End Sub
 
-    ' "Ver Cliente" opens the customers (MCLIENTE) on the line's customer, a text key (issue 55).
+    ' "Ver Cliente" opens the customers (MCLIENTE) on the line's customer, a text key.
     <Test()> Public Sub SeguimientoArticulosVentaAbreElClienteDeLaLinea()
         Dim form As CIMnto = DirectCast(Pantallas.Abrir("CISEGARTV"), CIMnto)
         Pantallas.SinMensajes(Sub() form.Execute())
@@ -155,7 +155,7 @@
         End Using
     End Sub
 
-    ' The carriers' notes' "Abrir Transportista" opens the ways of shipping (MFE) on the note's own (issue 41).
+    ' The carriers' notes' "Abrir Transportista" opens the ways of shipping (MFE) on the note's own.
     <Test()> Public Sub NotaTransportistaAbreLaFormaDeEnvioDelAlbaran()
         Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO' WHERE IDAlbaran = 990021")
         Try
@@ -173,7 +173,7 @@
         End Try
     End Sub
 
-    ' The delivery note's XML send (029 clsEnviarAlbaranXMLTLR) is an action row of the sales notes' screen (issue 41).
+    ' The delivery note's XML send (029 clsEnviarAlbaranXMLTLR) is an action row of the sales notes' screen.
     <Test()> Public Sub ElEnvioXMLDelAlbaranSeEjecutaDesdeElAlbaran()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
         Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
@@ -201,7 +201,7 @@
         CollectionAssert.AreEqual({IDAlbaran}, (From r As DataRow In filas.Rows Select CInt(r("NumericLink"))).ToList())
     End Sub
 
-    ' The carrier's note printed with the note counts the note's boxes once (issue 80).
+    ' The carrier's note printed with the note counts the note's boxes once.
     <Test()> Public Sub ImprimirDocumentacionConLaNotaDelTransportistaCuentaSusBultosUnaVez()
         Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO', NotaTransportista = '4601', NBultos = 3 WHERE IDAlbaran = 990021")
         Try
@@ -225,7 +225,7 @@
         End Try
     End Sub
 
-    ' A line that is not invoiced takes the quantity typed in the note's grid (issue 80).
+    ' A line that is not invoiced takes the quantity typed in the note's grid.
     <Test()> Public Sub LaCantidadDeUnaLineaSinFacturarSeEscribeEnLaRejilla()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
         Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
@@ -303,7 +303,7 @@
         Assert.AreEqual(1, New DataEngine().Filter("vFrmAlbaranVentaBultoContenedor", New NumberFilterItem("IDAlbaran", 990991), Nothing, Nothing, False, False).Rows.Count)
     End Sub
 
-    ' The box labels of AV-E099 (one article in boxes of 10 and 5) carry their packages' count (issue 80).
+    ' The box labels of AV-E099 (one article in boxes of 10 and 5) carry their packages' count.
     <Test()> Public Sub LasEtiquetasDeCajaLlevanElNumeroDeBultos()
         Dim etiquetas As DataTable = Cyrinex.Expertis.Application.ERP.AlbaranVenta.FuncionesEtiqueta.DataTableEtiCaja(0, 990991)
         Assert.AreEqual(3, etiquetas.Rows.Count)

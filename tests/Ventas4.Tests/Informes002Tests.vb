@@ -1,8 +1,8 @@
-' 002 AlbaranVenta: the reports of issue 46 printed from the Shell as a user prints them: MALB's print
+' 002 AlbaranVenta: the reports printed from the Shell as a user prints them: MALB's print
 ' command lists the valued note of services and the quality certificate (each refused where its
 ' handler says), and NOTATRANSP's "Imprimir Nota" binds the notes it groups, or those of every company;
-' its valued note (AV) prints the note through the auxiliary table (issue 52). CIGASTDIST's distributors'
-' letter, with its dialog's dates, and commissions list print by the credit notes' invoices it shows (issue 69).
+' its valued note (AV) prints the note through the auxiliary table. CIGASTDIST's distributors'
+' letter, with its dialog's dates, and commissions list print by the credit notes' invoices it shows.
 <TestFixture()> Public Class Informes002Tests
 
     <OneTimeSetUp()> Public Sub Abrir()
@@ -88,7 +88,7 @@
         End Try
     End Sub
 
-    ''' <summary>"Imprimir Nota" of two notes of one carrier's note delivered without an address: one line, their boxes summed (issue 80).</summary>
+    ''' <summary>"Imprimir Nota" of two notes of one carrier's note delivered without an address: one line, their boxes summed.</summary>
     <Test()> Public Sub ImprimirNotaAgrupaLosAlbaranesSinDireccion()
         Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO', NotaTransportista = 'NT80', NBultos = IDAlbaran - 990018 WHERE IDAlbaran IN (990021, 990022)")
         Try

@@ -1,6 +1,6 @@
 ' 200 OfertaComercial: the quote's document (IOC) from OFERCON's print command, selected by the quote's
-' number and revision, and the one its "Enviar Oferta por E-Mail" exports for the mail (OFCOMMAIL)
-' (issue 46). One Shell session.
+' number and revision, and the one its "Enviar Oferta por E-Mail" exports for the mail (OFCOMMAIL).
+' One Shell session.
 <TestFixture()> Public Class Informes200Tests
 
     <OneTimeSetUp()> Public Sub Abrir()

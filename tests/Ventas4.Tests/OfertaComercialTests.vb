@@ -37,7 +37,7 @@
 
     ' 196 Comercial: the quote OF-V196-1, made into the project OB196-1, shows it on its follow-up's
     ' Proyectos tab (OfertaComercialCabecera.SeguimientoProyectos, vNegOfertaComercialSeguimientoProyectos)
-    ' (db/app/seed/70_196_SeguimientoProyectos.sql) (issue 68).
+    ' (db/app/seed/70_196_SeguimientoProyectos.sql).
     <Test()> Public Sub ElSeguimientoDeProyectosMuestraElProyectoDeLaOferta()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("OFERCON"), SimpleMnto)
         Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9651961}))
@@ -50,7 +50,7 @@
 
     ' The quote OF-V200-2, of company E200EMP and of no customer, launches its sales order for the
     ' customer the company already is (LanzarPedidoInfo, vNegClienteEmpresa): the launch's dialog shows
-    ' it (db/app/seed/70_200_ClienteEmpresa.sql) (issue 68).
+    ' it (db/app/seed/70_200_ClienteEmpresa.sql).
     <Test()> Public Sub ElPedidoDeUnaOfertaDeEmpresaSeLanzaParaSuCliente()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("OFERCON"), SimpleMnto)
         Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {9652001}))

@@ -1,4 +1,4 @@
--- 019 ControlCaja, issue 25's last jobs. The till's sale reads whether its customer pays the
+-- 019 ControlCaja, the till's last jobs. The till's sale reads whether its customer pays the
 -- equivalence surcharge (MntoTPV.DesglosarImporte: TieneRE of the header), so its view is made
 -- again with it; the sales control's "Factura" (ControlVentas.CrearFactura) invoices only the sales
 -- of a customer of the general invoicing (its TipoFacturacion).

@@ -1,4 +1,4 @@
--- 004 Articulos: the structure reports of MntoCopiaRutaEstructura (issue 46): the first level of an
+-- 004 Articulos: the structure reports of MntoCopiaRutaEstructura: the first level of an
 -- item's structure, by the structure (its own lines) or by its structure type (the type's lines), and
 -- the item's technical sheet, its structure lines with the components' units and types.
 CREATE OR REPLACE VIEW "vRptEstructurasPrimerNivel" AS

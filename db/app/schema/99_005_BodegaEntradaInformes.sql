@@ -1,5 +1,5 @@
 -- 005 BdgEntrada: the pallets' ticket of a grape intake (BDGTKTPALET), the intake with its grower,
--- variety and vineyard; the screen repeats its row a pallet and numbers it in Palet (issue 46).
+-- variety and vineyard; the screen repeats its row a pallet and numbers it in Palet.
 CREATE OR REPLACE VIEW "vRptBdgTicketEntradaUvaPalet" AS
 SELECT e."IDEntrada", e."NEntrada", e."Fecha", e."Vendimia", e."IDCartillista", ca."DescCartillista", e."IDVariedad", va."DescVariedad",
        e."IDFinca", f."CFinca", f."DescFinca", e."Neto", e."NumeroPalets", CAST(NULL AS varchar(20)) AS "Palet"

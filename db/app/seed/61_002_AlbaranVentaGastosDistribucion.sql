@@ -1,7 +1,7 @@
 -- 002 AlbaranVenta: two deliveries made through the distributor V002DIS and already credited to it, each
 -- credit note invoiced on an invoice of its own, so that the distribution expenses (CIGASTDIST) list
 -- them, with their credit note's invoice, when the credited notes are asked for; its distributors'
--- letter and commissions list (CARTADIS, COMISDIS) print by those invoices (issue 69).
+-- letter and commissions list (CARTADIS, COMISDIS) print by those invoices.
 INSERT INTO tbalbaranventacabecera (idalbaran, nalbaran, idcontador, fechaalbaran, idcliente, idmoneda, cambioa, cambiob, estado,
                                     idclientedistribuidor, idalbaranabono, baseimponible, impiva, imptotal)
 VALUES (20693, 'AV-V002-A1', 'AV002', '2026-06-20', 'V002DIS', 'EUR', 1, 1, 0, NULL, NULL, -10, -2.1, -12.1),

@@ -1,4 +1,4 @@
--- 002 AlbaranVenta: the reports the screens' code prints (issue 46). MALB's print command lists the
+-- 002 AlbaranVenta: the reports the screens' code prints. MALB's print command lists the
 -- valued note of services (its handler cancels it for a note of another type) and the note's quality
 -- certificate (its options cancel it for a customer without certificate), each of the current note.
 -- The carriers' notes (NOTATRANSP) "Imprimir Nota" binds the notes it groups, or those of every

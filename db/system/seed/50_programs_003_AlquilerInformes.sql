@@ -1,5 +1,5 @@
 -- 003 Alquiler: the service order of the rental's chosen work (LODS), bound by the screen to the
--- work's rows of VrptMntoOrdenServicioGam (issue 46).
+-- work's rows of VrptMntoOrdenServicioGam.
 INSERT INTO xreport (idinforme, alias, descinforme, nombinforme, idtipoinforme)
 SELECT md5('xreport:' || r.alias)::uuid, r.alias, r.descr, r.alias || '.rpt', r.tipo
   FROM (VALUES ('LODS', 'Orden de servicio', 2)) AS r (alias, descr, tipo)

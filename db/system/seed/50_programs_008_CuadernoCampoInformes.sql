@@ -1,5 +1,5 @@
 -- 008 BodegaCuadernoCampo: the logbook's report of the holding (CUADEXPL), the current logbook, whose
--- subreports the screen filters on it (issue 46).
+-- subreports the screen filters on it.
 INSERT INTO xreport (idinforme, alias, descinforme, nombinforme, idtipoinforme)
 SELECT md5('xreport:' || r.alias)::uuid, r.alias, r.descr, r.alias || '.rpt', r.tipo
   FROM (VALUES ('CUADEXPL', 'Cuaderno de explotación', 1)) AS r (alias, descr, tipo)

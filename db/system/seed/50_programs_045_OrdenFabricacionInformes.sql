@@ -1,7 +1,7 @@
 -- 045 OrdenFabricacion: the OEE the query worked out (its rows and dates), the route sheets of the ticked
 -- orders (their copies), the centre's machine load (the query's filter and values), the orders' progress
 -- (the query's filter) and the series start control the order's action prints (the order); the order
--- its record (MORDFABR) prints, offering to launch it first (issue 69).
+-- its record (MORDFABR) prints, offering to launch it first.
 INSERT INTO xreport (idinforme, alias, descinforme, nombinforme, idtipoinforme)
 SELECT md5('xreport:' || r.alias)::uuid, r.alias, r.descr, r.alias || '.rpt', r.tipo
   FROM (VALUES ('CALCOEE', 'Cálculo OEE', 2),

@@ -2,7 +2,7 @@
 -- companies' screen (ActionSincronizarCuentas: the dialog chooses the account's or the user's
 -- activities and contact persons) and of the visits' query (AccionSincronizarActividad: the
 -- selected activity). ActionSincronizarTarea's row is on the projects' screen (044's MGEO,
--- 83_programs_Alias41.sql).
+-- 83_programs_Aliases.sql).
 INSERT INTO xaction (idaction, descaction, assembly, class, actionprogramtype, imagen, groupindex, orderingroup)
 VALUES (md5('xaction:ActionSincronizarCuentas')::uuid, 'Sincronizar con Outlook',
         'Expertis.Application.ERP.GlobalActionsOffice', 'Cyrinex.Expertis.Application.ERP.GlobalActionsOffice.ActionSincronizarCuentas', 0, NULL, 0, 0),

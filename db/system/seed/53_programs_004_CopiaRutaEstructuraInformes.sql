@@ -1,5 +1,5 @@
 -- 004 Articulos: the item's technical sheet, first-level and multilevel structures, which the
--- screen binds to the rows it reads for the item's structure or structure type (issue 46).
+-- screen binds to the rows it reads for the item's structure or structure type.
 INSERT INTO xreport (idinforme, alias, descinforme, nombinforme, idtipoinforme)
 SELECT md5('xreport:' || r.alias)::uuid, r.alias, r.descr, r.alias || '.rpt', r.tipo
   FROM (VALUES ('CSTDFIC', 'Ficha técnica del artículo', 2),

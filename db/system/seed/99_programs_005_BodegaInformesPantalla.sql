@@ -1,4 +1,4 @@
--- 005 Bodega: the reports the screens' code prints (issue 46): the grape intakes' lists by the query's
+-- 005 Bodega: the reports the screens' code prints: the grape intakes' lists by the query's
 -- filter with its dates as formulas; the planned operations, by the ticked or current plan; the farm
 -- works, the ticked ones; the intake's delivery note, analysis and tickets, by the current intake
 -- (the pallets' ticket bound to a row a pallet).

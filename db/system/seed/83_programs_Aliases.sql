@@ -1,4 +1,4 @@
--- Issue 41: the aliases the program's code opens screens by, the screens of the build that had no
+-- The aliases the program's code opens screens by, the screens of the build that had no
 -- program row, and the actions (IAction) no row registered.
 --
 -- Second rows for a screen already on the menu under another alias, or the only row of a screen
