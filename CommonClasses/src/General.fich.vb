@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Engine.BE
-
 Partial Public Class General
 
     ''' <summary>
