@@ -3,10 +3,6 @@
 ' test results and the forms shown. Questionnaires, forms and rule sets are registered in memory
 ' (RegistrarCuestionario, AgregarConjunto, GestorVisualizacion.RegistrarFormul); an expression
 ' names fields as Cnnnn and is evaluated with DataTable.Compute.
-Imports Galvelor.ETramit
-Imports Galvelor.ETramit.AdhForm
-Imports BradeTo.D2.Depuracion.Interfaz
-Imports BradeTo.D2.DataSetsCDRom.Depuracion
 
 Namespace BradeTo.D2.Depuracion.Formularios
 

@@ -2,8 +2,6 @@
 ' the pages are not drawn; the control shows a navigation tree, a menu and a toolbar, keeps the
 ' page, zoom, division and active field, raises the field events when a field is entered or written,
 ' and prints to a text summary of the form's values (UltimaImpresion).
-Imports Galvelor.ETramit.AdhForm
-Imports Galvelor.ETramit.Visor.Negocio
 
 Namespace Galvelor.ETramit.NetTramitNet
 
