@@ -132,13 +132,13 @@ namespace Excel
         {
             string[] partes = referencia.Replace("$", "").Split(':');
             int f1, c1;
-            Celda1(partes[0], out f1, out c1);
+            CeldaA1(partes[0], out f1, out c1);
             int f2 = f1, c2 = c1;
-            if (partes.Length > 1) Celda1(partes[1], out f2, out c2);
+            if (partes.Length > 1) CeldaA1(partes[1], out f2, out c2);
             return new Range(this, Math.Min(f1, f2), Math.Min(c1, c2), Math.Abs(f2 - f1) + 1, Math.Abs(c2 - c1) + 1, false);
         }
 
-        static void Celda1(string texto, out int fila, out int columna)
+        static void CeldaA1(string texto, out int fila, out int columna)
         {
             texto = texto.Trim().ToUpperInvariant();
             int i = 0;
