@@ -419,7 +419,7 @@ Public Class CIExtractos
     ''' its negative.
     ''' </summary>
     Private Sub fwiImporteDesde_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles fwiImporteDesde.Validated
-        If (CType(fwiImporteDesde.Value, Object)).GetType().ToString.Length > 0 Then
+        If fwiImporteDesde.Value.GetType().ToString.Length > 0 Then
             fwiImporteHasta.Value = fwiImporteDesde.Value
         End If
     End Sub
@@ -429,7 +429,7 @@ Public Class CIExtractos
     ''' single day.
     ''' </summary>
     Private Sub fwiFechaDesde_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles fwiFechaDesde.Validated
-        If (CType(fwiFechaDesde.Value, Object)).ToString.Length > 0 Then
+        If fwiFechaDesde.Value.ToString.Length > 0 Then
             fwiFechaHasta.Value = fwiFechaDesde.Value
         End If
     End Sub
