@@ -161,8 +161,8 @@ AndAlso ([Global].Length(Me.FwiCentroDesde.Text) = 0 And [Global].Length(Me.FwiC
 AndAlso ([Global].Length(Me.FwiFamilia.Text) = 0 And [Global].Length(Me.fwiTipo.Text) = 0) _
 AndAlso ([Global].Length(Me.FwiIDObra.Value) = 0 And [Global].Length(Me.FwiIdContador.Text) = 0) Then
 
-            If Not ([Global].Length(CStr(Me.fwiFechaDesde.Text)) > 0 AndAlso IsDate(Me.fwiFechaDesde.Text)) Then
-                If Not ([Global].Length(CStr(Me.fwiFechaHasta.Text)) > 0 AndAlso IsDate(Me.fwiFechaHasta.Text)) Then
+            If Not ([Global].Length(Me.fwiFechaDesde.Text) > 0 AndAlso IsDate(Me.fwiFechaDesde.Text)) Then
+                If Not ([Global].Length(Me.fwiFechaHasta.Text) > 0 AndAlso IsDate(Me.fwiFechaHasta.Text)) Then
 
                     blnRetorno = False
                 End If
@@ -193,8 +193,8 @@ AndAlso ([Global].Length(Me.FwiIDObra.Value) = 0 And [Global].Length(Me.FwiIdCon
 
                 ' The order check runs only when both boxes hold valid dates. A single date, or
                 ' unparseable text, passes through without comparison.
-                If ([Global].Length(CStr(Me.fwiFechaDesde.Text)) > 0 AndAlso IsDate(Me.fwiFechaDesde.Text)) _
-                    And [Global].Length(CStr(Me.fwiFechaHasta.Text)) > 0 AndAlso IsDate(Me.fwiFechaHasta.Text) Then
+                If ([Global].Length(Me.fwiFechaDesde.Text) > 0 AndAlso IsDate(Me.fwiFechaDesde.Text)) _
+                    And [Global].Length(Me.fwiFechaHasta.Text) > 0 AndAlso IsDate(Me.fwiFechaHasta.Text) Then
                     ' Si trae fechas. Comparo.
                     If CDate(Me.fwiFechaDesde.Text) > CDate(Me.fwiFechaHasta.Text) Then
                         ExpertisApp.GenerateMessage("Mensaje 1074 - La Fecha Hasta no puede ser más pequeña que la Fecha Desde.", _
@@ -257,10 +257,10 @@ AndAlso ([Global].Length(Me.FwiIDObra.Value) = 0 And [Global].Length(Me.FwiIdCon
 
                 ' Date bounds are added only for text that parses as a date. Invalid text in a
                 ' date box is left out of the filter instead of being sent.
-                If ([Global].Length(CStr(Me.fwiFechaDesde.Text)) > 0 AndAlso IsDate(Me.fwiFechaDesde.Text)) Then
+                If ([Global].Length(Me.fwiFechaDesde.Text) > 0 AndAlso IsDate(Me.fwiFechaDesde.Text)) Then
                     e.Filter.Add("FechaFactura", FilterOperator.GreaterThanOrEqual, Me.fwiFechaDesde.Text, FilterType.Date)
                 End If
-                If ([Global].Length(CStr(Me.fwiFechaHasta.Text)) > 0 AndAlso IsDate(Me.fwiFechaHasta.Text)) Then
+                If ([Global].Length(Me.fwiFechaHasta.Text) > 0 AndAlso IsDate(Me.fwiFechaHasta.Text)) Then
                     e.Filter.Add("FechaFactura", FilterOperator.LessThanOrEqual, Me.fwiFechaHasta.Text, FilterType.Date)
                 End If
 
