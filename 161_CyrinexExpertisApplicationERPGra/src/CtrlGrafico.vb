@@ -444,7 +444,7 @@ Partial Public Class CtrlGrafico
     End Sub
 
     Private Sub CambiarAreaParam()
-        If CInt(Me.MGraphicInfo.TipoAreaGrafico) <> -1 Then
+        If Me.MGraphicInfo.TipoAreaGrafico <> -1 Then
             Me.CmbArea.Value = Me.MGraphicInfo.TipoAreaGrafico
             Me.CmbArea.Enabled = False
             Me.CmbArea.Visible = False
