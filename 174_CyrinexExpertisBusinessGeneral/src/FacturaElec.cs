@@ -95,8 +95,7 @@ namespace Cyrinex.Expertis.Business.General
         {
             Filter f = new Filter();
             f.Add(new StringFilterItem("IDTipoFichero", ModeloFacturae));
-            DataTable dt = AdminData.GetEntityData("FicherosModeloDetalle", f);
-            return dt;
+            return AdminData.GetEntityData("FicherosModeloDetalle", f);
         }
     }
 }
