@@ -249,8 +249,7 @@ Public Class CIEvaluacionDesempeno
     End Function
 
     Private Function ComponerPieReport() As String
-        Dim pieHeader As String = " DATOS DEL GRAFICO" & vbNewLine
-        Return pieHeader
+        Return " DATOS DEL GRAFICO" & vbNewLine
     End Function
 
 End Class
