@@ -9,8 +9,8 @@ Imports Cyrinex.Expertis.Business.General
 
 Public Class frmCalendarioCentro
     Inherits SimpleMnto
-    Dim g As NeededData
-    Dim g2 As NeededData
+    Dim ndCalendar As NeededData
+    Dim ndTipoTurnos As NeededData
 #Region "Constructor"
 
     Public Sub New()
@@ -33,14 +33,14 @@ Public Class frmCalendarioCentro
         'Calendario
         Dim keyFields() As String = {"IDCentro"}
         ' Calendar rows hang off the current centre through IDCentro.
-        g = New NeededData("tbCalendarioCentro", RelationMode.Slave, keyFields, keyFields)
-        g.EntityName = "CalendarioCentro"
-        Me.AddDataItem(g)
+        ndCalendar = New NeededData("tbCalendarioCentro", RelationMode.Slave, keyFields, keyFields)
+        ndCalendar.EntityName = "CalendarioCentro"
+        Me.AddDataItem(ndCalendar)
 
         'Datos de los tipos de Turno
-        g2 = New NeededData("tbTipoTurno", RelationMode.Master, Nothing, Nothing)
-        g2.EntityName = "TipoTurno"
-        Me.AddDataItem(g2)
+        ndTipoTurnos = New NeededData("tbTipoTurno", RelationMode.Master, Nothing, Nothing)
+        ndTipoTurnos.EntityName = "TipoTurno"
+        Me.AddDataItem(ndTipoTurnos)
 
     End Sub
 
@@ -83,9 +83,9 @@ Public Class frmCalendarioCentro
         ' Shift types are bound only on the first navigation and reused for later centres. Cancel
         ' and Requery rebind them in CargarCalendario.
         If Calendar.dsAttributes Is Nothing Then
-            Calendar.dsAttributes = g2.Data
+            Calendar.dsAttributes = ndTipoTurnos.Data
         End If
-        Calendar.dsCalendar = g.Data
+        Calendar.dsCalendar = ndCalendar.Data
         Calendar.Visible = True
     End Sub
 
@@ -96,9 +96,9 @@ Public Class frmCalendarioCentro
         'El calendario lo crea para simplificar el proceso y por si es necesario añadirle mas filtro en algún momento
         Filter = Calendar.CreateMonthFilter(False)
 
-        ' The month filter has to be on g before the form loads its slave data, so only the month
+        ' The month filter has to be on ndCalendar before the form loads its slave data, so only the month
         ' shown is fetched for the new centre.
-        g.Filter = Filter
+        ndCalendar.Filter = Filter
 
     End Sub
 
@@ -136,8 +136,8 @@ Public Class frmCalendarioCentro
         ' rows rather than the edited copy.
         dt = ch.Filter(f)
 
-        g.Data = dt
-        Calendar.RefreshCalendar(g.Data, True)
+        ndCalendar.Data = dt
+        Calendar.RefreshCalendar(ndCalendar.Data, True)
     End Sub
 
 
@@ -146,13 +146,13 @@ Public Class frmCalendarioCentro
     End Sub
 
     Private Sub CargarCalendario(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles Cancel.Click, Requery.Click
-        Calendar.dsAttributes = g2.Data
-        Calendar.RefreshCalendar(g.Data, True)
+        Calendar.dsAttributes = ndTipoTurnos.Data
+        Calendar.RefreshCalendar(ndCalendar.Data, True)
     End Sub
 
     ''' <summary>
     ''' Month changes inside the calendar do not pass through the form's Navigating, so this handler
-    ''' queries the month itself and replaces g.Data.
+    ''' queries the month itself and replaces ndCalendar.Data.
     ''' </summary>
     Private Sub Calendar_CalendarNavigated(ByVal sender As Object, ByVal e As EventArgs) Handles Calendar.CalendarNavigated
         Dim f As Filter
@@ -166,8 +166,8 @@ Public Class frmCalendarioCentro
         ch = New CalendarioCentro
         dt = ch.Filter(f)
 
-        g.Data = dt
-        Calendar.RefreshCalendar(g.Data, False)
+        ndCalendar.Data = dt
+        Calendar.RefreshCalendar(ndCalendar.Data, False)
 
     End Sub
 
