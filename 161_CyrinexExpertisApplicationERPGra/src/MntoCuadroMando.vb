@@ -282,9 +282,9 @@ Public Class MntoCuadroMando
 
             StrOptions = StrOptions & "<IDGrafico>" & CStr(Source.GrpInfo.IDGrafico) & "</IDGrafico>"
             If Engine.Global.Length(Source.GrpInfo.TipoAreaGrafico) > 0 AndAlso Source.GrpInfo.TipoAreaGrafico <> -1 Then
-                StrOptions = StrOptions & "<AreaGrafico>" & CStr(CType(Source.GrpInfo.TipoAreaGrafico, Integer)) & "</AreaGrafico>"
+                StrOptions = StrOptions & "<AreaGrafico>" & CStr(Source.GrpInfo.TipoAreaGrafico) & "</AreaGrafico>"
             End If
-            StrOptions = StrOptions & "<TipoGrafico>" & CStr(CType(Source.GrpInfo.TipoGrafico, Integer)) & "</TipoGrafico>"
+            StrOptions = StrOptions & "<TipoGrafico>" & CStr(Source.GrpInfo.TipoGrafico) & "</TipoGrafico>"
             StrOptions = StrOptions & "<EstiloGrafico>" & Source.GrpInfo.EstiloGrafico & "</EstiloGrafico>"
             StrOptions = StrOptions & "<UDMedida>" & Source.GrpInfo.UDMedida & "</UDMedida>"
             StrOptions = StrOptions & "<Ver3D>" & Source.GrpInfo.FilterOptions.Ver3D & "</Ver3D>"
@@ -318,7 +318,7 @@ Public Class MntoCuadroMando
     Private Sub DoMouseDownCtrl(ByVal sender As Object, ByVal e As MouseEventArgs)
         If (e.Button = MouseButtons.Left) Then
             ' The PictureBox itself is the drag data, which AgregarControl looks for by type.
-            DirectCast(sender, PictureBox).DoDragDrop(CType(sender, PictureBox), DragDropEffects.All)
+            DirectCast(sender, PictureBox).DoDragDrop(sender, DragDropEffects.All)
         End If
     End Sub
 
