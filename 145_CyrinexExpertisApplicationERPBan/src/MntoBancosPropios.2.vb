@@ -274,11 +274,11 @@ Partial Public Class MntoBancosPropios
     Private Sub GridConceptosConcilBancaria_RecordAdding(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles GridConceptosConcilBancaria.AddingRecord
         ' Mandatory fields are checked in order and only the first missing one is reported.
         ' Nothing and empty values both count as missing.
-        If Length(DirectCast(Me.GridConceptosConcilBancaria, Janus.Windows.GridEX.GridEX).GetValue("IDConceptoComun")) <= 0 Then
+        If Length(Me.GridConceptosConcilBancaria.GetValue("IDConceptoComun")) <= 0 Then
             e.Cancel = CBool(ExpertisApp.GenerateMessage("El Concepto es un dato Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation))
-        ElseIf Length(DirectCast(Me.GridConceptosConcilBancaria, Janus.Windows.GridEX.GridEX).GetValue("IDTipoApunte")) <= 0 Then
+        ElseIf Length(Me.GridConceptosConcilBancaria.GetValue("IDTipoApunte")) <= 0 Then
             e.Cancel = CBool(ExpertisApp.GenerateMessage("El Tipo Apunte a generar es un dato Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation))
-        ElseIf Length(DirectCast(Me.GridConceptosConcilBancaria, Janus.Windows.GridEX.GridEX).GetValue("CContableContrapartida")) <= 0 Then
+        ElseIf Length(Me.GridConceptosConcilBancaria.GetValue("CContableContrapartida")) <= 0 Then
             e.Cancel = CBool(ExpertisApp.GenerateMessage("La C.Contable es un dato Obligatorio.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation))
         Else
 
