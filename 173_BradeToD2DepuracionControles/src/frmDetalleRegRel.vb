@@ -510,7 +510,7 @@ Calcular:
 
         If byteCount > 4000 Then
             bNumCaracteresOk = False
-            Mensaje.MostrarExclamacion("La explicación supera el limite de caracteres posibles en " & CStr(byteCount - 4000).ToString, "Validación de longitud", Me)
+            Mensaje.MostrarExclamacion("La explicación supera el limite de caracteres posibles en " & CStr(byteCount - 4000), "Validación de longitud", Me)
         End If
 
 
