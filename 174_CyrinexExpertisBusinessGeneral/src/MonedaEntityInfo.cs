@@ -42,7 +42,7 @@ namespace Cyrinex.Expertis.Business.General
             System.Data.DataTable dt;
             Moneda obj = new Moneda();
             dt = obj.SelOnPrimaryKey(new object[] {
-                        System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(PrimaryKey[0])});
+                        PrimaryKey[0]});
             // Rates are only looked up when a second key element (the date) is passed and the
             // currency row was found. Otherwise the row keeps its stored rates.
             if ((PrimaryKey.Length > 1) && (dt != null) && (dt.Rows.Count > 0))
@@ -51,19 +51,19 @@ namespace Cyrinex.Expertis.Business.General
                 // The procedure gets the currency code read from the found row, not the raw key,
                 // with the date as second argument.
                 dtCambio = ((System.Data.DataTable)(Cyrinex.Expertis.Engine.DAL.AdminData.Execute("sp_DivisaCambio", false, new object[] {
-                                System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(dt.Rows[0]["IDMoneda"]),
-                                System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(PrimaryKey[1])})));
+                                dt.Rows[0]["IDMoneda"],
+                                PrimaryKey[1]})));
                 // With no rate row for that date, the stored CambioA, CambioB and FechaCambio are
                 // left as they are.
                 if ((dtCambio.Rows.Count > 0))
                 {
                     // The row is patched before Fill(dt.Rows[0]) below, so the fields receive the
                     // dated rates. Moving this after the fill would load the stored ones.
-                    dt.Rows[0]["CambioA"] = System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(dtCambio.Rows[0]["CambioA"]);
-                    dt.Rows[0]["CambioB"] = System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(dtCambio.Rows[0]["CambioB"]);
+                    dt.Rows[0]["CambioA"] = dtCambio.Rows[0]["CambioA"];
+                    dt.Rows[0]["CambioB"] = dtCambio.Rows[0]["CambioB"];
                     // The procedure returns the rate date as Fecha, which is copied into
                     // FechaCambio.
-                    dt.Rows[0]["FechaCambio"] = System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(dtCambio.Rows[0]["Fecha"]);
+                    dt.Rows[0]["FechaCambio"] = dtCambio.Rows[0]["Fecha"];
                 }
             }
             if ((((dt != null) 

@@ -56,7 +56,7 @@ namespace Cyrinex.Expertis.Business.General
             Pais obj = new Pais();
             System.Data.DataTable dt;
             dt = obj.SelOnPrimaryKey(new object[] {
-                        System.Runtime.CompilerServices.RuntimeHelpers.GetObjectValue(PrimaryKey[0])});
+                        PrimaryKey[0]});
             // Only the first row returned is loaded.
             if ((dt.Rows.Count > 0))
             {
