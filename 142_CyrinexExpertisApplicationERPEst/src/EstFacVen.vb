@@ -53,9 +53,7 @@ Public Class EstFacVen
         ' The status list depends on whether accounting is enabled.
         If Param.Contabilidad Then
             Dim data As New EnumData("enumfvcEstado")
-            Dim oDs As DataView = data.EnumView
-
-            fwiEstado.DataSource = oDs
+            fwiEstado.DataSource = data.EnumView
         Else
             fwiEstado.DataSource = EnumData.EnumView("enumEstadoFacturaSinConta")
         End If
