@@ -322,9 +322,7 @@ Public Class CIIVAVenta
         Dim rptIVA As Report
         Try
             frmInf = New frmInforme
-            Dim blnOK As DialogResult = frmInf.ShowDialog
-
-            If blnOK = DialogResult.OK Then
+            If frmInf.ShowDialog = DialogResult.OK Then
 
                 Dim filtro As Filter = New Filter
                 ' Both report types get the invoice IDs from GridIVA's rows. Each ID is stored
