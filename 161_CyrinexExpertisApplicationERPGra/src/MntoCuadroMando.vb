@@ -230,7 +230,7 @@ Public Class MntoCuadroMando
     Private Sub GrabarDatosComponentes(ByVal Dr As DataRow, ByVal Ctrl As Object)
 
         If Ctrl.GetType() Is GetType(CtrlMgrGrid) Then
-            Dr("IDTipoControl") = 0
+            Dr("IDTipoControl") = Business.BusinessEnum.enumTipoControlCuadroMando.TipoGrid
             Dr("Col") = CType(Ctrl, CtrlMgrGrid).LayoutSource.Col
             Dr("Row") = CType(Ctrl, CtrlMgrGrid).LayoutSource.Row
             Dr("ColSpan") = CType(Ctrl, CtrlMgrGrid).LayoutSource.ColSpan
@@ -267,7 +267,7 @@ Public Class MntoCuadroMando
             Dr("Options") = StrOptions
 
         ElseIf Ctrl.GetType() Is GetType(CtrlMgrGraphic) Then
-            Dr("IDTipoControl") = 1
+            Dr("IDTipoControl") = Business.BusinessEnum.enumTipoControlCuadroMando.TipoGrafico
             Dr("Col") = CType(Ctrl, CtrlMgrGraphic).LayoutSource.Col
             Dr("Row") = CType(Ctrl, CtrlMgrGraphic).LayoutSource.Row
             Dr("ColSpan") = CType(Ctrl, CtrlMgrGraphic).LayoutSource.ColSpan
@@ -296,7 +296,7 @@ Public Class MntoCuadroMando
             Dr("Options") = StrOptions
 
         ElseIf Ctrl.GetType() Is GetType(CtrlMgrReportService) Then
-            Dr("IDTipoControl") = 2
+            Dr("IDTipoControl") = Business.BusinessEnum.enumTipoControlCuadroMando.TipoReportService
             Dr("Col") = CType(Ctrl, CtrlMgrReportService).LayoutSource.Col
             Dr("Row") = CType(Ctrl, CtrlMgrReportService).LayoutSource.Row
             Dr("ColSpan") = CType(Ctrl, CtrlMgrReportService).LayoutSource.ColSpan
@@ -915,7 +915,7 @@ Public Class MntoCuadroMando
                     ' These type codes must match the ones GrabarDatosComponentes writes: 0 is a
                     ' grid, 1 a graphic and 2 a report service.
                     Select Case CInt(Dr("IDTipoControl"))
-                        Case 0
+                        Case Business.BusinessEnum.enumTipoControlCuadroMando.TipoGrid
                             ControlTemp = New CtrlMgrGrid
                             CType(ControlTemp, CtrlMgrGrid).OptionsSource = New CtrlMgrGrid().GetOptionsSource(Dr("Options"))
                             CType(ControlTemp, CtrlMgrGrid).LayoutSource = New CtrlMgrGrid.DataLayoutSource(Dr("Row"), Dr("Col"), Dr("RowSpan"), Dr("ColSpan"))
@@ -929,7 +929,7 @@ Public Class MntoCuadroMando
                             If Dr("RowSpan") <> 0 Then Me.TableMain.SetRowSpan(ControlTemp, Dr("RowSpan"))
                             If Dr("ColSpan") <> 0 Then Me.TableMain.SetColumnSpan(ControlTemp, Dr("ColSpan"))
 
-                        Case 1
+                        Case Business.BusinessEnum.enumTipoControlCuadroMando.TipoGrafico
                             ControlTemp = New CtrlMgrGraphic
                             CType(ControlTemp, CtrlMgrGraphic).OptionsSource = New CtrlMgrGraphic().GetOptionsSource(Dr("Options"))
                             CType(ControlTemp, CtrlMgrGraphic).LayoutSource = New CtrlMgrGraphic.DataLayoutSource(Dr("Row"), Dr("Col"), Dr("RowSpan"), Dr("ColSpan"))
@@ -963,7 +963,7 @@ Public Class MntoCuadroMando
                                 Me.FrmFiltrosGraficos.Visible = True
                             End If
 
-                        Case 2
+                        Case Business.BusinessEnum.enumTipoControlCuadroMando.TipoReportService
                             ControlTemp = New CtrlMgrReportService
                             CType(ControlTemp, CtrlMgrReportService).OptionsSource = New CtrlMgrReportService().GetOptionsSource(Dr("Options"))
                             CType(ControlTemp, CtrlMgrReportService).LayoutSource = New CtrlMgrReportService.DataLayoutSource(Dr("Row"), Dr("Col"), Dr("RowSpan"), Dr("ColSpan"))
