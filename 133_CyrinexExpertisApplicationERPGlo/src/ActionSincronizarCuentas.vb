@@ -13,13 +13,10 @@ Public Class ActionSincronizarCuentas
     Public Sub Execute(ByVal EntityName As String, ByVal ProgramID As System.Guid, ByVal Record As System.Data.DataTable) Implements Engine.IAction.Execute
         Dim dtSincronizacion As dataSincronizacion
         Dim frm As frmConfigSincronizacionCuenta
-        Dim bReturn As DialogResult
 
         frm = New frmConfigSincronizacionCuenta
         Try
-        bReturn = frm.ShowDialog()
-
-        If bReturn = DialogResult.OK Then
+        If frm.ShowDialog() = DialogResult.OK Then
 
             ' If the dialog returns OK with no activities and no contacts chosen, nothing is
             ' synchronised and no message is shown.
