@@ -59,8 +59,8 @@ namespace Cyrinex.Expertis.Engine.BE
             if (retrieveDataObject.ViewName.Len() != 0 | retrieveDataObject.EntityName.Len() != 0)
             {
                 goToData = CheckNavigationFields(action, retrieveDataObject, goToData, valueToFind);
-                // The NotRetrieveMain flag skips the main table entirely, but related tables are
-                // still read, those in Filter mode among them.
+                // The DenyRead restriction skips the main table entirely, but related tables are
+                // still read, those with NoRelation among them.
                 if ((retrieveDataObject.Restriction & EntityRestriction.DenyRead) <= 0)
                 {
                     primaryTableData = RetrievePrimaryTable(action, retrieveDataObject, profile, goToData);
@@ -70,8 +70,8 @@ namespace Cyrinex.Expertis.Engine.BE
                         this.LogEntityAccess(action, retrieveDataObject.EntityName, retrieveDataObject.Name, primaryTableData, goToData, EntityAccessMode.Read);
                     }
 
-                    // A GoTo that finds nothing is reported as an error. Other navigation on an
-                    // empty result returns just the empty main table, without related data. AddNew
+                    // A GoRecord that finds nothing is reported as an error. Other navigation on an
+                    // empty result returns just the empty main table, without related data. SchemaOnly
                     // keeps going so that related tables come back for a blank form.
                     if (action == DataProviderActions.GoRecord && primaryTableData.Rows.Count == 0)
                     {
@@ -105,7 +105,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 {
                     if ((relatedData.Restriction & EntityRestriction.DenyRead) <= 0)
                     {
-                        // Filter-mode relations do not depend on the main record. Linked relations
+                        // NoRelation relations do not depend on the main record. Linked relations
                         // need a current main row and their key fields.
                         if (relatedData.RelationMode == RelationMode.NoRelation || ((businessData != null) && (relatedData.PrimaryDataFields != null)))
                         {
@@ -153,8 +153,8 @@ namespace Cyrinex.Expertis.Engine.BE
                 {
                     primaryTableData = RetrievePrimaryTable(action, retrieveDataObject, profile, goToData);
                     // This path has no early exit for an empty result, so related tables are still
-                    // serialized after an empty non-GoTo read. The main table is serialized before
-                    // logging and before the GoTo check, so it is written even when the GoTo error
+                    // serialized after an empty non-GoRecord read. The main table is serialized before
+                    // logging and before the GoRecord check, so it is written even when the GoRecord error
                     // follows.
                     primaryTableData.TableName = retrieveDataObject.Name;
                     serializer.Serialize(primaryTableData);
@@ -680,7 +680,7 @@ namespace Cyrinex.Expertis.Engine.BE
             int numRegs = 0;
             Guid program = GetGuidFromString(programName);
 
-            // Logs one record when data exists, otherwise zero. On an empty GoTo, the key values
+            // Logs one record when data exists, otherwise zero. On an empty GoRecord, the key values
             // are taken from the navigation data instead, so the audit shows what was searched
             // for.
             if (data != null && data.Rows.Count > 0)
@@ -792,7 +792,7 @@ namespace Cyrinex.Expertis.Engine.BE
                 ProfileFilter profileFilter = GetProfileFilter(profile, relatedDataItem.EntityName);
                 DataTable dt = AdminData.GetData(retrieveView, filter, null, null, false, false, profileFilter);
 
-                // Only Filter-mode relations are audited here, since linked relations follow a
+                // Only NoRelation relations are audited here, since linked relations follow a
                 // main record that is logged already.
                 if (logRequired && relatedDataItem.RelationMode == RelationMode.NoRelation)
                 {
@@ -905,9 +905,9 @@ namespace Cyrinex.Expertis.Engine.BE
         /// <returns>Tabla solicitada</returns>
         private DataTable RetrievePrimaryTable(DataProviderActions action, RetrieveData retrieveDataObject, IProfile profile, DataTable recordId)
         {
-            // AddNew returns the schema with no rows; Complementary builds a defaults row; Requery
+            // SchemaOnly returns the schema with no rows; NewRecord builds a defaults row; Refresh
             // applies the stored filter; every other action navigates from the recordId key row.
-            // All except AddNew and Complementary apply the user's row filter.
+            // All except SchemaOnly and NewRecord apply the user's row filter.
             if (retrieveDataObject.ViewName.Len() != 0 | retrieveDataObject.EntityName.Len() != 0)
             {
                 ProfileFilter profileFilter;
