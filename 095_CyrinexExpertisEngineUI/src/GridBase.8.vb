@@ -72,7 +72,7 @@ Partial Public Class GridBase
         End If
 
         Using exporter As New Janus.Windows.GridEX.Export.GridEXExporter()
-            exporter.GridEX = CType(Me, Janus.Windows.GridEX.GridEX)
+            exporter.GridEX = Me
             ' FileMode.Create overwrites an existing file of the same name. The stream is closed
             ' before OpenExcelFile runs, so the file is fully written and no longer held open when
             ' it is opened.

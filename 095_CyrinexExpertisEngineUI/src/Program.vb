@@ -760,7 +760,7 @@ Partial Public Class ExpertisApp
 
 	Public Shared Function IsFormOpen(ByVal programID As Guid) As Boolean
 		Dim formId As String = programID.ToString
-		For Each frm As Form In DirectCast(mfrmShell, Object).MdiChildren
+		For Each frm As Form In mfrmShell.MdiChildren
 			If (frm.Name = formId) Then
 				Return True
 			End If
@@ -778,7 +778,7 @@ Partial Public Class ExpertisApp
 
 	Public Shared Sub ActivateForm(ByVal programID As Guid)
 		Dim formId As String = programID.ToString
-		For Each frm As Form In DirectCast(mfrmShell, Object).MdiChildren
+		For Each frm As Form In mfrmShell.MdiChildren
 			If (frm.Name = formId) Then
 				frm.BringToFront()
                 Exit Sub
@@ -796,7 +796,7 @@ Partial Public Class ExpertisApp
 
 	Public Shared Function GetForm(ByVal programID As Guid) As Form
 		Dim formId As String = programID.ToString
-		For Each frm As Form In DirectCast(mfrmShell, Object).MdiChildren
+		For Each frm As Form In mfrmShell.MdiChildren
 			If (frm.Name = formId) Then
 				Return frm
 			End If
@@ -943,7 +943,7 @@ Partial Public Class ExpertisApp
 
 	Public Shared Sub CloseForm(ByVal programID As Guid)
         Dim formId As String = programID.ToString
-        For Each frm As Form In DirectCast(mfrmShell, Object).MdiChildren
+        For Each frm As Form In mfrmShell.MdiChildren
             If (frm.Name = formId) Then
                 frm.Close()
                 Exit Sub

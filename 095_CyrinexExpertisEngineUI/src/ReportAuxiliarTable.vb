@@ -240,7 +240,7 @@ Public Class ReportAuxiliarTable
             End If
 
             ' obtiene el valor predeterminado para el número de copias
-            Dim copies As Int32 = CType(1, Int32)
+            Dim copies As Int32 = 1
             Dim copiesSource As String = Nothing
 
             ' obtiene el valor predeterminado para las copias que debe ser aplicado
@@ -248,7 +248,7 @@ Public Class ReportAuxiliarTable
 
             ' busca la columna de donde deberá tomarse el número de copias para
             ' cada fila de datos
-            Dim obj As Object = CType(mSettings.CopiesSource, Object)
+            Dim obj As Object = mSettings.CopiesSource
             ' CopiesSource accepts a column name, a DataColumn, a grid column or a CheckField.
             ' Each one is reduced to the column name used to look up the value in every row.
             If Not IsNothing(obj) Then
