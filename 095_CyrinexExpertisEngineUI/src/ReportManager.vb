@@ -54,47 +54,47 @@ Public Class ReportManager
    Private Function ConfigureReportByEventsAndContinue() As Boolean
        ' Without the flag, the report runs as already configured and no events are raised.
        If Not Me.mLaunchedByApplication Then Return True
-       Dim be1 As New ReportDesignObjectsEventArgs(Me.mReport.ReportData)
-       RaiseEvent SetReportDesignObjects(Me, be1)
-       If be1.Cancel Then Return False
-       Dim be2 As New ReportSelectionCriteriaEventArgs(Me.mReport.ReportData)
+       Dim designArgs As New ReportDesignObjectsEventArgs(Me.mReport.ReportData)
+       RaiseEvent SetReportDesignObjects(Me, designArgs)
+       If designArgs.Cancel Then Return False
+       Dim criteriaArgs As New ReportSelectionCriteriaEventArgs(Me.mReport.ReportData)
        ' Selection criteria are requested only for these four types. For other types,
-       ' be2.Cancel stays False.
+       ' criteriaArgs.Cancel stays False.
        If Me.mReport.ReportType = ReportType.Horizontal _
                Or Me.mReport.ReportType = ReportType.ReportFrame _
                Or Me.mReport.ReportType = ReportType.Tree _
                Or Me.mReport.ReportType = ReportType.Vertical Then
-           RaiseEvent SetReportSelectionCriteria(Me, be2)
+           RaiseEvent SetReportSelectionCriteria(Me, criteriaArgs)
        End If
-       If be2.Cancel Then Return False
-       Dim be3 As New ReportDataSourceEventArgs(Me.mReport.Alias)
+       If criteriaArgs.Cancel Then Return False
+       Dim dataSourceArgs As New ReportDataSourceEventArgs(Me.mReport.Alias)
        If Me.mReport.ReportType = ReportType.Horizontal _
                Or Me.mReport.ReportType = ReportType.Custom _
                Or Me.mReport.ReportType = ReportType.Tree _
                Or Me.mReport.ReportType = ReportType.Vertical Then
-           RaiseEvent SetReportDataSource(Me, be3)
-           If be3.Cancel Then Return False
-           Me.mReport.DataSource = be3.DataSource
+           RaiseEvent SetReportDataSource(Me, dataSourceArgs)
+           If dataSourceArgs.Cancel Then Return False
+           Me.mReport.DataSource = dataSourceArgs.DataSource
        ElseIf Me.mReport.ReportType = ReportType.TemporaryFiles Then
            ' The auxiliary table values are put into the event args so the handler can see
            ' and change them, then they are written back. A cancel leaves the table
            ' unchanged.
            Dim auxTable As ReportAuxiliarTable = Me.mReport.AuxiliarTable
-           be3.DataSource = auxTable.DataSource
-           be3.AuxiliarTableSettings.LinkField = auxTable.Settings.LinkField
-           be3.AuxiliarTableSettings.CopiesDefaultvalue = auxTable.Settings.CopiesDefaultvalue
-           be3.AuxiliarTableSettings.CopiesSource = auxTable.Settings.CopiesSource
-           RaiseEvent SetReportDataSource(Me, be3)
-           If be3.Cancel Then Return False
-           auxTable.Settings.LinkField = be3.AuxiliarTableSettings.LinkField
-           auxTable.DataSource = be3.DataSource
-           auxTable.Settings.CopiesDefaultvalue = be3.AuxiliarTableSettings.CopiesDefaultvalue
-           auxTable.Settings.CopiesSource = be3.AuxiliarTableSettings.CopiesSource
+           dataSourceArgs.DataSource = auxTable.DataSource
+           dataSourceArgs.AuxiliarTableSettings.LinkField = auxTable.Settings.LinkField
+           dataSourceArgs.AuxiliarTableSettings.CopiesDefaultvalue = auxTable.Settings.CopiesDefaultvalue
+           dataSourceArgs.AuxiliarTableSettings.CopiesSource = auxTable.Settings.CopiesSource
+           RaiseEvent SetReportDataSource(Me, dataSourceArgs)
+           If dataSourceArgs.Cancel Then Return False
+           auxTable.Settings.LinkField = dataSourceArgs.AuxiliarTableSettings.LinkField
+           auxTable.DataSource = dataSourceArgs.DataSource
+           auxTable.Settings.CopiesDefaultvalue = dataSourceArgs.AuxiliarTableSettings.CopiesDefaultvalue
+           auxTable.Settings.CopiesSource = dataSourceArgs.AuxiliarTableSettings.CopiesSource
        End If
-       Dim be4 As New ReportExportOptionsEventArgs(Me.mReport.Alias)
-       be4.Options = mExportOptions
-       RaiseEvent SetReportOptions(Me, be4)
-       If be4.Cancel Then Return False
+       Dim optionsArgs As New ReportExportOptionsEventArgs(Me.mReport.Alias)
+       optionsArgs.Options = mExportOptions
+       RaiseEvent SetReportOptions(Me, optionsArgs)
+       If optionsArgs.Cancel Then Return False
        Return True
    End Function
    Public Sub OpenReport()
