@@ -63,8 +63,7 @@ namespace Cyrinex.Expertis.Engine.BE
         #region Profile Filter
         public ProfileFilter GetProfileFilter(string entity)
         {
-            ProfileFilter filter = DataEngine.GetProfileFilter(entity);
-            return filter;
+            return DataEngine.GetProfileFilter(entity);
         }
         #endregion
 
@@ -1517,8 +1516,7 @@ namespace Cyrinex.Expertis.Engine.BE
 
         private ApplicationException SerializableException(Exception exc)
         {
-            ApplicationException ex = new ApplicationException("Excepción de Crystal Reports: " + exc.Message + "\r\n" + exc.StackTrace);
-            return ex;
+            return new ApplicationException("Excepción de Crystal Reports: " + exc.Message + "\r\n" + exc.StackTrace);
         }
 
         private string GetReportPath()

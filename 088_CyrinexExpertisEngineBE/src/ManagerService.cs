@@ -43,8 +43,7 @@ namespace Cyrinex.Expertis.Engine.BE
 
         public IEnumerable GetSystemList(Type type, IFilter filter, string order)
         {
-            IList list = AdminData.GetListOf(type, filter, order, true);
-            return list;
+            return AdminData.GetListOf(type, filter, order, true);
         }
 
         /// <summary>
