@@ -2066,8 +2066,7 @@ namespace Cyrinex.Expertis.Engine.DAL
             generator.Emit(OpCodes.Ldloc, result.LocalIndex);
             generator.Emit(OpCodes.Ret);
 
-            FillMethod result1 = (FillMethod)dynamicMethod.CreateDelegate(typeof(FillMethod));
-            return result1;
+            return (FillMethod)dynamicMethod.CreateDelegate(typeof(FillMethod));
         }
 
         private static string DataObjectTableName(Type tp)
