@@ -1599,8 +1599,7 @@ Partial Public Class ExpertisApp
           GetType(Runtime.InteropServices.GuidAttribute), False))
 
         If Not meta Is Nothing Then
-            Dim id As Guid = New Guid(meta.Value)
-            Return id
+            Return New Guid(meta.Value)
         Else
             MsgBox("No se ha encontrado un identificador de producto. El identificador de " _
               & "producto se agrega a una aplicación usando el atributo GuidAttribute a nivel " _
