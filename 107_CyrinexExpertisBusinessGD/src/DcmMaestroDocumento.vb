@@ -540,8 +540,7 @@ Public Class DcmMaestroDocumento
   End Sub
 
   <Task()> Public Shared Function GetxUser(ByVal data As Object, ByVal services As ServiceProvider) As DataTable
-    Dim dt As DataTable = New DataEngine().Filter("xUser", Nothing, , "CUsuario")
-    Return dt
+    Return New DataEngine().Filter("xUser", Nothing, , "CUsuario")
   End Function
 
 #End Region
