@@ -23,7 +23,7 @@ Public Class frmSelOperario
     Private Sub frmSelOperario_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Only workers with BonosProduccion set are listed, ordered by code. The list is reloaded
         ' on every activation.
-        Dim dtOperarios As DataTable = New Cyrinex.Expertis.Business.General.Operario().Filter(New Cyrinex.Expertis.Engine.FilterItem("BonosProduccion", Cyrinex.Expertis.Engine.FilterOperator.Equal, CType(True, Object)), "IdOperario", "IdOperario, DescOperario")
+        Dim dtOperarios As DataTable = New Cyrinex.Expertis.Business.General.Operario().Filter(New Cyrinex.Expertis.Engine.FilterItem("BonosProduccion", Cyrinex.Expertis.Engine.FilterOperator.Equal, True), "IdOperario", "IdOperario, DescOperario")
         Me.Icon = My.Resources.iOperario
         Me.gridOperario.DataSource = dtOperarios
         Me.lblTitle.Text = "Identificación de Operario"
