@@ -108,7 +108,7 @@ Public Class frmSelHora
         Dim cancelEventArgs As New System.ComponentModel.CancelEventArgs
         ' Enter runs validation first, so an unreadable time shows the message and does not
         ' submit.
-        If (e.KeyCode = 13) Then
+        If (e.KeyCode = Keys.Enter) Then
             Me.txtHora_Validating(txtHora, cancelEventArgs)
             If Not cancelEventArgs.Cancel Then
                 btnOK_Click(btnOk, Nothing)

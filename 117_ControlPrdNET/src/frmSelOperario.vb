@@ -75,7 +75,7 @@ Public Class frmSelOperario
         Me.txtIDOperario_Validating(txtIdOperario, objCancelEventArgs)
         ' Validation runs on every key release so the OK state tracks the text. Enter submits only
         ' a valid code.
-        If e.KeyCode = 13 AndAlso Not objCancelEventArgs.Cancel Then
+        If e.KeyCode = Keys.Enter AndAlso Not objCancelEventArgs.Cancel Then
             btnOK_Click(btnOk, Nothing)
         End If
     End Sub
