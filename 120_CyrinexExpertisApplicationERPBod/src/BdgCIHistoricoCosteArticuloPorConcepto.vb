@@ -54,19 +54,19 @@ Public Class BdgCIHistoricoCosteArticuloPorConcepto
   Protected Overridable Sub cbxFechaCalculoHasta_ValueChanged_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxFechaCalculoHasta.ValueChanged, cbxFechaCalculoHasta.Validated
 
     If Length(cbxFechaCalculoHasta.Value) > 0 Then
-      Dim dblFechaCierre As Date
-      dblFechaCierre = CDate(cbxFechaCalculoHasta.Value)
+      Dim dFechaCierre As Date
+      dFechaCierre = CDate(cbxFechaCalculoHasta.Value)
 
       ' A date with no time part is moved to 23:59:59 of the same day, so the LessOrEqual filter
       ' on FechaCalculo takes in every calculation made that day. For example, 15/03 00:00:00
       ' becomes 15/03 23:59:59. Setting Value raises ValueChanged again, but the time is then no
       ' longer midnight, so it does not loop.
-      If dblFechaCierre.Hour = 0 AndAlso _
-      dblFechaCierre.Minute = 0 AndAlso _
-       dblFechaCierre.Second = 0 Then
+      If dFechaCierre.Hour = 0 AndAlso _
+      dFechaCierre.Minute = 0 AndAlso _
+       dFechaCierre.Second = 0 Then
         cbxFechaCalculoHasta.Value = New Date( _
-         dblFechaCierre.Year, dblFechaCierre.Month, _
-       dblFechaCierre.Day, 23, 59, 59)
+         dFechaCierre.Year, dFechaCierre.Month, _
+       dFechaCierre.Day, 23, 59, 59)
       End If
     End If
   End Sub
