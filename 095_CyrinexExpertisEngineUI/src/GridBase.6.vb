@@ -87,17 +87,17 @@ Partial Public Class GridBase
 
         ' Subscribers hear only of non-empty selections.
         If e.Selected.Rows.Count > 0 Then
-            Dim f2 As New GridAdvSearchSelectionChangedEventArgs(e.Selected, mAdvOpenSearchColumn.Key)
-            Me.OnAdvSearchSelectionChaged(f2)
+            Dim gridArgs As New GridAdvSearchSelectionChangedEventArgs(e.Selected, mAdvOpenSearchColumn.Key)
+            Me.OnAdvSearchSelectionChaged(gridArgs)
         End If
     End Sub
 
     Private Sub mAdvSearch_SetPredefinedFilter(ByVal sender As Object, ByVal e As AdvSearchFilterEventArgs) Handles mAdvSearch.SetPredefinedFilter
-        Dim f2 As New GridAdvSearchFilterEventArgs(e.Filter, mAdvOpenSearchColumn.Key)
-        Me.OnAdvSearchSetPredefinedFilter(f2)
+        Dim gridArgs As New GridAdvSearchFilterEventArgs(e.Filter, mAdvOpenSearchColumn.Key)
+        Me.OnAdvSearchSetPredefinedFilter(gridArgs)
         ' Handlers may replace the filter or force it, so both are copied back to the search.
-        e.Filter = f2.Filter
-        e.ForcePredefinedFilter = f2.ForcePredefinedFilter
+        e.Filter = gridArgs.Filter
+        e.ForcePredefinedFilter = gridArgs.ForcePredefinedFilter
     End Sub
 
     Protected Sub OnAdvSearchSetPredefinedFilter(ByVal e As GridAdvSearchFilterEventArgs)
@@ -113,13 +113,13 @@ Partial Public Class GridBase
     End Sub
 
     Private Sub mAdvSearch_NotInList(ByVal sender As Object, ByVal e As NotInListEventArgs) Handles mAdvSearch.NotInList
-        Dim f2 As New AdvSearchNotInListEventArgs(mAdvOpenSearchColumn.Key, e.Value)
+        Dim gridArgs As New AdvSearchNotInListEventArgs(mAdvOpenSearchColumn.Key, e.Value)
         ' Cancel passes through the grid event in both directions, and Handled is taken from
         ' it.
-        f2.Cancel = e.Cancel
-        Me.OnAdvSearchNotInList(f2)
-        e.Cancel = f2.Cancel
-        e.Handled = f2.Handled
+        gridArgs.Cancel = e.Cancel
+        Me.OnAdvSearchNotInList(gridArgs)
+        e.Cancel = gridArgs.Cancel
+        e.Handled = gridArgs.Handled
     End Sub
 
     Protected Overrides Sub OnUpdatingCell(ByVal e As Janus.Windows.GridEX.UpdatingCellEventArgs)
