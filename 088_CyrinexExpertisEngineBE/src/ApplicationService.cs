@@ -2144,7 +2144,7 @@ namespace Cyrinex.Expertis.Engine.BE
         {
             if (context.TokenInfo != null)
             {
-                lock ((object)_runningProcessesDictionary)
+                lock (_runningProcessesDictionary)
                 {
                     _runningProcessesDictionary.Add(context.ProcessId,
                         new ProcessThreadData
@@ -2161,7 +2161,7 @@ namespace Cyrinex.Expertis.Engine.BE
         {
             if (context.TokenInfo != null)
             {
-                lock ((object)_runningProcessesDictionary)
+                lock (_runningProcessesDictionary)
                 {
                     _runningProcessesDictionary.Remove(context.ProcessId);
                 }
@@ -2202,7 +2202,7 @@ namespace Cyrinex.Expertis.Engine.BE
         public IList<ProcessInfo> GetMachineProcessInfo()
         {
             string machineName = Environment.MachineName;
-            lock ((object)_runningProcessesDictionary)
+            lock (_runningProcessesDictionary)
             {
             return _runningProcessesDictionary.Values.Where(processData => processData.Context.TokenInfo != null).
                                             Select(processData => new ProcessInfo()
@@ -2221,7 +2221,7 @@ namespace Cyrinex.Expertis.Engine.BE
         public void AbortProcess(Guid processId, TokenInfo token)
         {
             ProcessThreadData threadData = null;
-            lock ((object)_runningProcessesDictionary)
+            lock (_runningProcessesDictionary)
             {
                 _runningProcessesDictionary.TryGetValue(processId, out threadData);
             }
