@@ -428,7 +428,7 @@ Public Class CICompClteProv
     ''' counts as 0.
     ''' </summary>
     Private Sub jngCobros_RecordChecked(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.CheckedEventArgs)
-        If CType(e.CheckState, Cyrinex.Expertis.Engine.UI.CheckStates) <> Cyrinex.Expertis.Engine.UI.CheckStates.UnChecked Then
+        If e.CheckState <> Cyrinex.Expertis.Engine.UI.CheckStates.UnChecked Then
             Me.fwiTotalMarcadoCobro.Value = Me.fwiTotalMarcadoCobro.Value + Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
         Else
             Me.fwiTotalMarcadoCobro.Value = Me.fwiTotalMarcadoCobro.Value - Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
@@ -461,7 +461,7 @@ Public Class CICompClteProv
     End Sub
 
     Private Sub jngPagos_RecordChecked(ByVal sender As Object, ByVal e As Cyrinex.Expertis.Engine.UI.CheckedEventArgs)
-        If CType(e.CheckState, Cyrinex.Expertis.Engine.UI.CheckStates) <> Cyrinex.Expertis.Engine.UI.CheckStates.UnChecked Then
+        If e.CheckState <> Cyrinex.Expertis.Engine.UI.CheckStates.UnChecked Then
             Me.fwiTotalMarcadoPago.Value = Me.fwiTotalMarcadoPago.Value + Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
         Else
             Me.fwiTotalMarcadoPago.Value = Me.fwiTotalMarcadoPago.Value - Cyrinex.Expertis.Engine.Global.Nz(e.Row.DataRow("ImpVencimientoA"), 0)
