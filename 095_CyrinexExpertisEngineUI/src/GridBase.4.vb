@@ -363,7 +363,7 @@ Partial Public Class GridBase
                     Dim formFullName As String = f.GetType.FullName
                     ' A form that is not a FormBase is matched to the first user program whose
                     ' FullName equals the form's full type name.
-                    prog = CType(ExpertisApp.SessionDescriptor.UserPrograms, Hashtable).Values.OfType(Of Program)().FirstOrDefault(Function(p) p.FullName = formFullName)
+                    prog = ExpertisApp.SessionDescriptor.UserPrograms.Values.OfType(Of Program)().FirstOrDefault(Function(p) p.FullName = formFullName)
                 End If
             End If
             ' If no form or program is found, the result is Guid.Empty.
