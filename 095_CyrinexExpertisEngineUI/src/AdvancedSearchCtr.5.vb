@@ -157,7 +157,7 @@ Partial Public Class AdvancedSearchCtr
             If asf.DataTypeName Is Nothing Then
                 ctr = New TextBox
             ElseIf Type.GetType(asf.DataTypeName) Is GetType(Date) Then
-                If oDfoi.Operator = 19 Then
+                If oDfoi.Operator = ASearchFilterOperator.DateRange Then
                     ctr = New DateRange
                     DirectCast(ctr, DateRange).ColumnName = oDfoi.DynamicFilterItem.Field
                 Else
