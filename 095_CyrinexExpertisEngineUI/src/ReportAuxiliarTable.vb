@@ -319,11 +319,11 @@ Public Class ReportAuxiliarTable
     ''' </summary>
     Public Function UpdateData() As Guid
         Try
-            Dim tmp As DataTable = Me.TransformData()
-            If Not IsNothing(tmp) Then
-                If tmp.Rows.Count > 0 Then
+            Dim transformed As DataTable = Me.TransformData()
+            If Not IsNothing(transformed) Then
+                If transformed.Rows.Count > 0 Then
                     Dim dts As New Cyrinex.Expertis.Engine.BE.DataEngine
-                    dts.InsertAssistantTable(tmp)
+                    dts.InsertAssistantTable(transformed)
                     Return mProcess
                 End If
             End If
