@@ -1,4 +1,4 @@
-' 005 Bodega: what the operation control's grids do on their events (BdgCtrlOperacion.evt.vb), on the real
+' 005 Bodega: what the operation control's grids do on their events (BdgCtrlOperacion.EventosGrids.vb), on the real
 ' operation OP098-1 (98_005) opened from BDGOPERCN: its destination line T26 (D005B, 200 l) and charges added
 ' to it in memory, never saved.
 Partial Public Class BodegaMaestrosTests
