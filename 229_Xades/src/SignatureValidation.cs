@@ -226,7 +226,7 @@ namespace Xades{
                     bool comprobado = false;
                     for (int i = 0; i < listaOCSPRevocationValues.Count; i++){
                         BasicOcspResp bor = (BasicOcspResp)listaOCSPRevocationValues.ElementAt(i).GetResponseObject();
-                        X509Certificate2 cert = new X509Certificate2(((BasicOcspResp)bor).GetCerts()[0].GetEncoded());
+                        X509Certificate2 cert = new X509Certificate2(bor.GetCerts()[0].GetEncoded());
                         if (!listaCertificateValues.Any(c => Utils.VerificarFirmaOCSP(bor, Utils.ReadCertificate(c)))) {
                             throw new Exception(Consts.ErrorRevocaionsRefs);
                         }

@@ -217,9 +217,9 @@ namespace Xades
 						return "The OCSP response signature could not be verified!";
 					}
 					BcOcsp.SingleResp[] sr = r.Responses;
-					BcOcsp.CertificateID foundId = (BcOcsp.CertificateID)sr[0].GetCertID();
+					BcOcsp.CertificateID foundId = sr[0].GetCertID();
 					
-					object val = (object)sr[0].GetCertStatus();
+					object val = sr[0].GetCertStatus();
 					if (val != null)
 					{
 						if ( val is BcOcsp.RevokedStatus )
