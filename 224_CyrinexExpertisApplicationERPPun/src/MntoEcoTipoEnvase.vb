@@ -30,11 +30,11 @@ Public Class MntoEcoTipoEnvase
         Dim rowsRep() As System.Data.DataRow
         Dim tbRep As System.Data.DataTable
 
-        If Length(CType(Grid, Janus.Windows.GridEX.GridEX).GetValue("IDTipoEnvase")) > 0 Then
-            If CType(Grid, Janus.Windows.GridEX.GridEX).RecordCount > 0 Then
-                tbRep = CType(Grid, UI.GridBase).DataSource
+        If Length(Grid.GetValue("IDTipoEnvase")) > 0 Then
+            If Grid.RecordCount > 0 Then
+                tbRep = Grid.DataSource
                 ' Quotes are doubled so the filter stays valid, e.g. A'B becomes 'A''B'.
-                rowsRep = tbRep.Select("IDTipoEnvase = '" & Replace(CStr(CType(Grid, Janus.Windows.GridEX.GridEX).GetValue("IDTipoEnvase")), "'", "''") & "'")
+                rowsRep = tbRep.Select("IDTipoEnvase = '" & Replace(CStr(Grid.GetValue("IDTipoEnvase")), "'", "''") & "'")
 
                 If rowsRep.Length > 0 Then
                     Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("El Tipo Envase introducido ya existe en la lista.", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
