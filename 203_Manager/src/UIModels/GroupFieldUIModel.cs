@@ -94,9 +94,7 @@ namespace Manager.UIModels
         {
             get 
             {
-                bool result = ((Data.IDSeguridad & (int)Restriccion.DenyRead) != 0);
-
-                return result;
+                return ((Data.IDSeguridad & (int)Restriccion.DenyRead) != 0);
             }
             set 
             {

@@ -41,8 +41,7 @@ namespace Manager.ViewModels
         {
             var managerService = new ManagerService();
             var items = managerService.GetSessions();
-            var list = items.Select(data => new ActiveSessionModel(data)).ToList();
-            return list;
+            return items.Select(data => new ActiveSessionModel(data)).ToList();
         }
 
         protected override void InitialiseHeader()

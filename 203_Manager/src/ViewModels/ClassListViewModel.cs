@@ -50,9 +50,7 @@ namespace Manager.ViewModels
         {
             get
             {
-                ListCollectionView list = CollectionViewSource.GetDefaultView(ItemsSource) as ListCollectionView;
-
-                return list;
+                return CollectionViewSource.GetDefaultView(ItemsSource) as ListCollectionView;
             }
         }
 

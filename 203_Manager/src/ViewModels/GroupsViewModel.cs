@@ -225,8 +225,7 @@ namespace Manager.ViewModels
 
         protected override List<string> GetFilterableProperties()
         {
-            List<string> propertyNames = new List<string> { "Name" };
-            return propertyNames;
+            return new List<string> { "Name" };
         }
 
         protected override void OnSelectedItemChanged()

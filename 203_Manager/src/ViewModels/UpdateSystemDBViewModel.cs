@@ -81,8 +81,7 @@ namespace Manager.ViewModels
         private static List<DataBase> GetDataBaseItems()
         {
             ManagerService manager = new ManagerService();
-            List<DataBase> result = manager.GetSystemList(typeof(DataBase)) as List<DataBase>;
-            return result;
+            return manager.GetSystemList(typeof(DataBase)) as List<DataBase>;
         }
 
 
