@@ -139,7 +139,7 @@ Public Class CIOferta
         If (e.Button = Windows.Forms.MouseButtons.Right) Then 'Rightclick
 
             If Not IsNothing(Me.Grid) Then
-                If CType(Me.Grid, Janus.Windows.GridEX.GridEX).RowCount > 0 Then
+                If Me.Grid.RowCount > 0 Then
 
                     ' Both commands are hidden first so that a row without a company or customer
                     ' never shows the option left over from the previous row.

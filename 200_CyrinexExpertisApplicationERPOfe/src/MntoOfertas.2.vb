@@ -442,7 +442,7 @@ Partial Public Class MntoOfertas
             'Propiedades de las Grids
             CargarPropiedadesGrid()
             Dim dtEstados As DataTable = New OfertaComercialEstado().Filter(New Filter)
-            DirectCast(DirectCast(grxPresupuesto, Janus.Windows.GridEX.GridEX).DropDowns("Estados Comerciales"), Janus.Windows.GridEX.GridEX).SetDataBinding(dtEstados, Nothing)
+            DirectCast(grxPresupuesto.DropDowns("Estados Comerciales"), Janus.Windows.GridEX.GridEX).SetDataBinding(dtEstados, Nothing)
             'Carga de propiedades de los ordenadores
             mOrdenadorLineas.CampoAOrdenar = "Orden"
             mOrdenadorLineas.CampoClave = "IDLineaOfertaComercial"

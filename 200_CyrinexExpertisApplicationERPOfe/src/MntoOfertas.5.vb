@@ -475,13 +475,13 @@ Partial Public Class MntoOfertas
         ' value.
         If mIDArticuloConfig <> mOriginalValueArticulo Then
 
-            CType(Me.grxArticulo, Janus.Windows.GridEX.GridEX).SetValue("IDArticulo", mIDArticuloConfig)
+            Me.grxArticulo.SetValue("IDArticulo", mIDArticuloConfig)
             grxArticulo.InvokeBusinessRules("IDArticulo", mIDArticuloConfig, mOriginalValueArticulo)
 
-            CType(Me.grxArticulo, Janus.Windows.GridEX.GridEX).SetValue("QEstimadaConsumo", 1)
+            Me.grxArticulo.SetValue("QEstimadaConsumo", 1)
             grxArticulo.InvokeBusinessRules("QEstimadaConsumo", 1, mOriginalValueQEstimadaConsumo)
 
-            CType(Me.grxArticulo, Janus.Windows.GridEX.GridEX).SetValue("margenOfertaTrabajo", 0)
+            Me.grxArticulo.SetValue("margenOfertaTrabajo", 0)
             grxArticulo.InvokeBusinessRules("margenOfertaTrabajo", 0, mOriginalValueMargenOfertaTrabajo)
         End If
 
@@ -489,14 +489,14 @@ Partial Public Class MntoOfertas
             ' The evaluation is written only when it differs from the stored one, with a null
             ' stored value read as 0.
             If Nz(grxArticulo.Value("IDEvaluador"), 0) <> sender.IDEvaluacion Then
-                CType(Me.grxArticulo, Janus.Windows.GridEX.GridEX).SetValue("IDEvaluador", sender.IDEvaluacion)
+                Me.grxArticulo.SetValue("IDEvaluador", sender.IDEvaluacion)
             End If
         End If
 
         ' Commit happens only after every value above has been set, so the row is saved once
         ' with the configured data.
         grxArticulo.UpdateOnLeave = True
-        CType(grxArticulo, Janus.Windows.GridEX.GridEX).UpdateData()
+        grxArticulo.UpdateData()
 
         ' The originals are reset so a later configurator run cannot compare against this
         ' article.
