@@ -122,7 +122,7 @@ Partial Public Class MntoOfertas
                     If log.Errors.Length > 0 Then
                         ExpertisApp.GenerateMessage(log.Errors(0).MessageError)
                     Else
-                        GotoRecord(9, Nothing, Nothing)
+                        GotoRecord(DataProviderActions.Requery, Nothing, Nothing)
                         If ExpertisApp.GenerateMessage("Proceso terminado.|¿Desea abrir la ficha del cliente?.", MessageBoxButtons.YesNo, MessageBoxIcon.Information, ControlChars.CrLf) = System.Windows.Forms.DialogResult.Yes Then
                             ExpertisApp.OpenForm("MCLIENTE", New StringFilterItem("IDCliente", advCliente.Value), Nothing, Nothing)
                         End If
@@ -178,7 +178,7 @@ Partial Public Class MntoOfertas
             Dim oLog As LogProcess = DataEng.RunProcess(GetType(PrcCrearPedidoCompraOfertaComercial), DataProc)
             CommonMembers.TratarLog(oLog, enumTipoDocumentoCreado.PedidoCompra, True, True, Nothing)
 
-            GotoRecord(9, Nothing, Nothing)
+            GotoRecord(DataProviderActions.Requery, Nothing, Nothing)
 
         End If
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class MntoOfertas
             Dim oLog As LogProcess = DataEng.RunProcess(GetType(PrcCrearPedidoVentaOfertaComercial), DataProc)
             CommonMembers.TratarLog(oLog, enumTipoDocumentoCreado.PedidoVenta, True, True, Nothing)
 
-            GotoRecord(9, Nothing, Nothing)
+            GotoRecord(DataProviderActions.Requery, Nothing, Nothing)
 
         End If
     End Sub
