@@ -92,12 +92,12 @@ Public Class frmParametrizacion
     Private Sub cmbAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAceptar.Click
 
         ' The same trimmed text is validated and then stored.
-        If ValidarPath(Trim(CStr(Me.txtPath.Text))) Then
+        If ValidarPath(Trim(Me.txtPath.Text)) Then
 
             ' Only an existing parameter row is updated, and the form closes only after that
             ' update.
             If Me.mdtParamPath.Rows.Count > 0 Then
-                Me.mdtParamPath.Rows(0).Item("Valor") = Trim(CStr(Me.txtPath.Text))
+                Me.mdtParamPath.Rows(0).Item("Valor") = Trim(Me.txtPath.Text)
 
                 Dim ClsParametro As New Parametro
                 ClsParametro.Update(Me.mdtParamPath)
