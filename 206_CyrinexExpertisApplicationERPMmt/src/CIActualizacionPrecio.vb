@@ -57,10 +57,7 @@ Public Class CIActualizacionPrecio
                             Dim oForm As New frmMostrarErrores
                             oForm.Abrir(oLogProcess.Errors, ExpertisApp.Traslate("Se han producido los siguientes errores en la actualización de precio."), False)
                         Else
-                            Dim EMessage As New String("Proceso finalizado.")
-                            Dim EButtom As MessageBoxButtons = MessageBoxButtons.OK
-                            Dim EIcon As MessageBoxIcon = MessageBoxIcon.Information
-                            ExpertisApp.GenerateMessage(EMessage, EButtom, EIcon)
+                            ExpertisApp.GenerateMessage("Proceso finalizado.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
                     ' Unchecking and re-running the query discards the checked rows and the prices
@@ -68,22 +65,13 @@ Public Class CIActualizacionPrecio
                     Me.UncheckAll.InvokeOnClick()
                     Me.ExecuteQuery.InvokeOnClick()
                 Else
-                    Dim EMessage As New String("No se ha indicado el precio en todas las lineas seleccionadas.")
-                    Dim EButtom As MessageBoxButtons = MessageBoxButtons.OK
-                    Dim EIcon As MessageBoxIcon = MessageBoxIcon.Information
-                    ExpertisApp.GenerateMessage(EMessage, EButtom, EIcon)
+                    ExpertisApp.GenerateMessage("No se ha indicado el precio en todas las lineas seleccionadas.", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
-                Dim EMessage As New String("No se han seleccionado registros.")
-                Dim EButtom As MessageBoxButtons = MessageBoxButtons.OK
-                Dim EIcon As MessageBoxIcon = MessageBoxIcon.Information
-                ExpertisApp.GenerateMessage(EMessage, EButtom, EIcon)
+                ExpertisApp.GenerateMessage("No se han seleccionado registros.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
-            Dim EMessage As New String("No se han indicado una fecha.")
-            Dim EButtom As MessageBoxButtons = MessageBoxButtons.OK
-            Dim EIcon As MessageBoxIcon = MessageBoxIcon.Information
-            ExpertisApp.GenerateMessage(EMessage, EButtom, EIcon)
+            ExpertisApp.GenerateMessage("No se han indicado una fecha.", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
