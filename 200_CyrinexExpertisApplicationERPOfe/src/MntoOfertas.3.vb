@@ -28,8 +28,7 @@ Partial Public Class MntoOfertas
             ' Address and postal code are required by client maintenance, so they are checked
             ' before the user is asked to confirm.
             If Length(txtDireccion.Text) = 0 OrElse Length(txtCodPostal.Text) = 0 Then
-                Dim msg1 As String = "Los campos Dirección y Código Postal son obligatorios en el Mantenimiento de Clientes. Debe rellenarlos antes de lanzar el proceso de conversión de Empresa en Cliente."
-                ExpertisApp.GenerateMessage(msg1, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ExpertisApp.GenerateMessage("Los campos Dirección y Código Postal son obligatorios en el Mantenimiento de Clientes. Debe rellenarlos antes de lanzar el proceso de conversión de Empresa en Cliente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 If ExpertisApp.GenerateMessage("Se va a proceder a la conversión de la Empresa en Cliente. ¿Desea continuar?.", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
 
@@ -62,8 +61,7 @@ Partial Public Class MntoOfertas
                             End If
                         End If
                     Else
-                        Dim msg As String = "Proceso cancelado"
-                        ExpertisApp.GenerateMessage(msg, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        ExpertisApp.GenerateMessage("Proceso cancelado", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 End If
             End If
@@ -114,8 +112,7 @@ Partial Public Class MntoOfertas
             ' ComprobarArticulosPresupuesto runs before the client test, so the user can be
             ' asked about missing articles even when no client exists.
             If ComprobarArticulosPresupuesto() AndAlso Length(advCliente.Text) > 0 Then
-                Dim msg As String = "Este proceso actualizará las condiciones comerciales del cliente " & Quoted(ulDescCliente.Text) & "."
-                ExpertisApp.GenerateMessage(msg, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ExpertisApp.GenerateMessage("Este proceso actualizará las condiciones comerciales del cliente " & Quoted(ulDescCliente.Text) & ".", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If Length(advCliente.Text) > 0 Then
                     ' The update is keyed on the offer ID; the client form opens for the offer's client.
                     Dim log As Business.General.LogProcess = ExpertisApp.ExecuteTask(Of Integer(), Business.General.LogProcess)(AddressOf OfertaComercialCabecera.ActualizarCliente, New Integer() {CType(CurrentRow("IDOfertaComercial"), Integer)})
