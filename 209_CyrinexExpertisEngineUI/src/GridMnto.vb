@@ -606,8 +606,7 @@ Partial Public Class GridMnto
        If TypeOf formAction Is Action Then
          CType(formAction, Action).ActionSub.Invoke()
        ElseIf TypeOf formAction Is ActionInfo Then
-         Dim actInfo As ActionInfo = CType(formAction, ActionInfo)
-         ExecuteAction(actInfo)
+         ExecuteAction(CType(formAction, ActionInfo))
        End If
      End If
    End Sub
