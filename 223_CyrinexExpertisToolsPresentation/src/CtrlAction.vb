@@ -57,10 +57,10 @@ Public Class CtrlAction
             End If
             ChkActivated.Checked = MStAction.Activated
         Else
-            ' With no action assigned, the step starts as type 0 and active, but the combo value
+            ' With no action assigned, the step starts as an image and active, but the combo value
             ' is not set here.
             MStAction = New StActions()
-            MStAction.Type = 0
+            MStAction.Type = General.ActionType.Image
             MStAction.Activated = True
         End If
 
@@ -74,11 +74,11 @@ Public Class CtrlAction
         objfrm.ShowDialog()
 
         ' The options are taken however the dialog closes. MStCita and MStAction then refer to the
-        ' same object, and its type is forced to 4.
+        ' same object, and its type is forced to Citas.
         MStCita = objfrm.Options
         objfrm.Dispose()
         MStAction = MStCita
-        MStAction.Type = 4
+        MStAction.Type = General.ActionType.Citas
     End Sub
 
     Private Sub ConfigImage()
@@ -90,7 +90,7 @@ Public Class CtrlAction
         objFrm.Options = MStAction
         If objFrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             MStAction = objFrm.Options
-            MStAction.Type = 0
+            MStAction.Type = General.ActionType.Image
         End If
         objFrm.Dispose()
     End Sub
@@ -106,19 +106,19 @@ Public Class CtrlAction
     Private Sub BtnExaminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExaminar.Click
         Dim Title As String = String.Empty
         Dim Filters As String = String.Empty
-        ' The file filter depends on the numeric type code. Type 4 has no case here, so the dialog
+        ' The file filter depends on the action type. Citas has no case here, so the dialog
         ' opens with an empty title and filter.
         Select Case MStAction.Type
-            Case 0
+            Case General.ActionType.Image
                 Title = "Seleccione Imagen para Mostrar"
                 Filters = "Ficheros JPG (*.jpg)|*.jpg" + "|Ficheros JPEG (*.jpeg)|*.jpeg" + "|Ficheros BMP (*.bmp)|*.bmp"
-            Case 1
+            Case General.ActionType.Video
                 Title = "Seleccione Fichero de Vídeo para Mostrar"
                 Filters = "Ficheros MP4 (*.mp4)|*.mp4" + "|Ficheros AVI (*.avi)|*.avi" + "|Ficheros WMV (*.wmv)|*.wmv"
-            Case 3
+            Case General.ActionType.Flash
                 Title = "Seleccione Fichero de tipo Flash para Mostrar"
                 Filters = "Ficheros Flash (*.swf)|*.swf"
-            Case 2
+            Case General.ActionType.PowerPoint
                 Title = "Seleccione Fichero Office Powerpoint para Mostrar"
                 Filters = "Ficheros Powerpoint 2007 - 2010 (*.ppsx)|*.ppsx"
         End Select
@@ -134,10 +134,10 @@ Public Class CtrlAction
     Private Sub BtnConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConfig.Click
 
         Select Case MStAction.Type
-            Case 0
+            Case General.ActionType.Image
                 ConfigImage()
 
-            Case 4
+            Case General.ActionType.Citas
                 ConfigCita()
 
         End Select

@@ -95,7 +95,7 @@ Public Class FrmMain
 
                 Select Case StAction.Type
 
-                    Case 0
+                    Case General.ActionType.Image
 
                         Dim FrmImageAction As New FrmImage
 
@@ -108,7 +108,7 @@ Public Class FrmMain
 
                         FrmImageAction.Show()
 
-                    Case 1
+                    Case General.ActionType.Video
 
                         Dim FrmMovieAction As New FrmMovie
 
@@ -118,7 +118,7 @@ Public Class FrmMain
 
                         FrmMovieAction.Show()
 
-                    Case 3
+                    Case General.ActionType.Flash
 
                         Dim FrmWebAction As New FrmWeb
 
@@ -129,7 +129,7 @@ Public Class FrmMain
 
                         FrmWebAction.Show()
 
-                    Case 2
+                    Case General.ActionType.PowerPoint
 
                         Dim FrmPptAction As New FrmPpt
 
@@ -140,7 +140,7 @@ Public Class FrmMain
 
                         FrmPptAction.Show()
 
-                    Case 4
+                    Case General.ActionType.Task
 
                         Dim FrmQueryAction As New FrmTask
 
@@ -333,7 +333,7 @@ Public Class FrmMain
 
         Select Case StAction.Type
 
-            Case 0
+            Case General.ActionType.Image
 
                 ' Only one display form is open at a time, so the first form with the matching
                 ' type and name is the one to close.
@@ -349,7 +349,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 1
+            Case General.ActionType.Video
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -363,7 +363,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 3
+            Case General.ActionType.Flash
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -377,7 +377,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 2
+            Case General.ActionType.PowerPoint
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -396,7 +396,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 4
+            Case General.ActionType.Task
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -432,7 +432,7 @@ Public Class FrmMain
 
         Select Case StAction.Type
 
-            Case 0
+            Case General.ActionType.Image
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -446,7 +446,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 1
+            Case General.ActionType.Video
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -460,7 +460,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 3
+            Case General.ActionType.Flash
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -474,7 +474,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 2
+            Case General.ActionType.PowerPoint
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -492,7 +492,7 @@ Public Class FrmMain
 
                 Next
 
-            Case 4
+            Case General.ActionType.Task
 
                 For Each FrmOpen As Form In Application.OpenForms
 
@@ -667,7 +667,7 @@ Public Class FrmMain
 
                 Select Case StAction.Type
 
-                    Case 0
+                    Case General.ActionType.Image
 
                         For Each FrmOpen As Form In Application.OpenForms
 
@@ -681,7 +681,7 @@ Public Class FrmMain
 
                         Next
 
-                    Case 1
+                    Case General.ActionType.Video
 
                         For Each FrmOpen As Form In Application.OpenForms
 
@@ -695,7 +695,7 @@ Public Class FrmMain
 
                         Next
 
-                    Case 3
+                    Case General.ActionType.Flash
 
                         For Each FrmOpen As Form In Application.OpenForms
 
@@ -709,7 +709,7 @@ Public Class FrmMain
 
                         Next
 
-                    Case 2
+                    Case General.ActionType.PowerPoint
 
                         For Each FrmOpen As Form In Application.OpenForms
 
@@ -727,7 +727,7 @@ Public Class FrmMain
 
                         Next
 
-                    Case 4
+                    Case General.ActionType.Task
 
                         For Each FrmOpen As Form In Application.OpenForms
 
