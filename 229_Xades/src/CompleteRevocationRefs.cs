@@ -109,7 +109,7 @@ namespace Xades
         private bool addCRLList(X509Certificate2 certificado)
         {
             List<string> listaHosting;
-            byte[] tmp = null;
+            byte[] crlBytes = null;
             try
             {
                 listaHosting = getAIACRL(certificado);
@@ -122,9 +122,9 @@ namespace Xades
                         req.Timeout = 25000;
                         using (WebResponse resp = req.GetResponse())
                         {
-                            tmp = Utils.ReadFully(resp.GetResponseStream(), 0);
+                            crlBytes = Utils.ReadFully(resp.GetResponseStream(), 0);
                         }
-                        Org.BouncyCastle.X509.X509Crl crl = new X509CrlParser().ReadCrl(tmp);
+                        Org.BouncyCastle.X509.X509Crl crl = new X509CrlParser().ReadCrl(crlBytes);
                         listaCRL.Add(crl);
                         return true;
                     }

@@ -71,12 +71,12 @@ namespace Xades{
             }
             if (elemtmp != null)
             {
-                string tmp = "<SignatureValue xmlns=\"http://www.w3.org/2000/09/xmldsig#\"";
+                string xml = "<SignatureValue xmlns=\"http://www.w3.org/2000/09/xmldsig#\"";
                 for (int i = 0; i < atts.Count; i++)
-                    tmp += atts[i];
-                tmp +=
+                    xml += atts[i];
+                xml +=
                     ">" + elemtmp.ChildNodes[0].Value + "</SignatureValue>";
-                doc.LoadXml(tmp);
+                doc.LoadXml(xml);
                 t.LoadInput(doc);
                 Stream s = (Stream)t.GetOutput();
                 using (StreamReader readerstring = new StreamReader(s))
@@ -92,12 +92,12 @@ namespace Xades{
             }
             if (elemtmp != null)
             {
-                string tmp = "<SignatureTimeStamp Id=\"SignatureTimeStamp\" xmlns=\"http://uri.etsi.org/01903/v1.3.2#\"";
+                string xml = "<SignatureTimeStamp Id=\"SignatureTimeStamp\" xmlns=\"http://uri.etsi.org/01903/v1.3.2#\"";
                 for (int i = 0; i < atts.Count; i++)
-                    tmp += atts[i];
-                tmp +=
+                    xml += atts[i];
+                xml +=
                     ">" + elemtmp.InnerXml + "</SignatureTimeStamp>";
-                doc.LoadXml(tmp);
+                doc.LoadXml(xml);
                 t.LoadInput(doc);
                 Stream s = (Stream)t.GetOutput();
                 using (StreamReader readerstring = new StreamReader(s))
@@ -113,13 +113,13 @@ namespace Xades{
             }
             if (elemtmp != null)
             {
-                string tmp = "<CompleteCertificateRefs Id=\"CompleteCertificationRefs\" "
+                string xml = "<CompleteCertificateRefs Id=\"CompleteCertificationRefs\" "
                     + "xmlns=\"http://uri.etsi.org/01903/v1.3.2#\"";
                 for (int i = 0; i < atts.Count; i++)
-                    tmp += atts[i];
-                tmp +=
+                    xml += atts[i];
+                xml +=
                     ">" + elemtmp.ChildNodes[0].OuterXml + "</CompleteCertificateRefs>";
-                doc.LoadXml(tmp);
+                doc.LoadXml(xml);
                 t.LoadInput(doc);
                 Stream s = (Stream)t.GetOutput();
                 using (StreamReader readerstring = new StreamReader(s))
@@ -135,13 +135,13 @@ namespace Xades{
             }
             if (elemtmp != null)
             {
-                string tmp = "<CompleteRevocationRefs Id=\"CompleteRevocationRefs\" "
+                string xml = "<CompleteRevocationRefs Id=\"CompleteRevocationRefs\" "
                     + "xmlns=\"http://uri.etsi.org/01903/v1.3.2#\"";
                 for (int i = 0; i < atts.Count; i++)
-                    tmp += atts[i];
-                tmp +=
+                    xml += atts[i];
+                xml +=
                     ">" + elemtmp.InnerXml + "</CompleteRevocationRefs>";
-                doc.LoadXml(tmp);
+                doc.LoadXml(xml);
                 t.LoadInput(doc);
                 Stream s = (Stream)t.GetOutput();
                 using (StreamReader readerstring = new StreamReader(s))
@@ -151,8 +151,8 @@ namespace Xades{
             }
             //Ya tenemos el string, entonces hacemos la llamada al timestamp
             string comp = strSigValue + strSigTS + strSigCompleteCert + strSigRevocation;
-            UTF8Encoding ascEncoding = new UTF8Encoding(false);
-            TimeStampResponse tsr = Utils.getTSResponse(Utils.getSHA1(ascEncoding.GetBytes(comp)),user,password,urlTSA);
+            UTF8Encoding utf8Encoding = new UTF8Encoding(false);
+            TimeStampResponse tsr = Utils.getTSResponse(Utils.getSHA1(utf8Encoding.GetBytes(comp)),user,password,urlTSA);
             if (tsr != null)
             {
                 encapsultedTimeStampElement.InnerText = Convert.ToBase64String(tsr.TimeStampToken.ToCmsSignedData().GetEncoded());
