@@ -26,10 +26,9 @@ Public Class frmRemplazar
 
 #Region "Atributos"
     ''' <summary>
-    ''' Defaults to 3, which is Cancelar's implicit enum value, so closing the window from the title
-    ''' bar reports a cancel. Reordering the enum breaks this.
+    ''' Defaults to Cancelar, so closing the window from the title bar reports a cancel.
     ''' </summary>
-    Private TipoReempSelec As Integer = 3
+    Private TipoReempSelec As Integer = TipoReemplazo.Cancelar
 #End Region
 
 #Region "Propiedades"
