@@ -395,12 +395,12 @@ Public Class ConsolidaDCManiobra
     ''' </summary>
     <Task()> Public Shared Function ValidarDiarios(ByVal IDEjercicio As String, ByVal services As BE.BusinessProcesses.ServiceProvider) As Boolean
         Dim dt As DataTable
-        Dim vb As Boolean = False
+        Dim hayDiarios As Boolean = False
         dt = New DiarioContable().Filter(New StringFilterItem("IDEjercicio", IDEjercicio), Nothing, "top 1 IDApunte")
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
-            vb = True
+            hayDiarios = True
         End If
-        Return vb
+        Return hayDiarios
     End Function
 
     ''' <summary>
