@@ -9,7 +9,7 @@ Public Class DocumentoPedidoVentaEDI
     Inherits DocumentoComercial
 
     Public Sub New(ByVal Cabecera As PedCabEDI, ByVal services As ServiceProvider)
-        MyBase.New(CType(Cabecera, ComercialCab), services)
+        MyBase.New(Cabecera, services)
     End Sub
 
     Public Sub New(ByVal ParamArray PrimaryKey() As Object)

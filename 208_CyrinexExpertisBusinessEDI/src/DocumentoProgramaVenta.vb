@@ -12,7 +12,7 @@ Public Class DocumentoProgramaVenta
 
     Public Sub New(ByVal Cabecera As ProgramaCabEDI, _
                    ByVal services As ServiceProvider)
-        MyBase.New(CType(Cabecera, ComercialCab), services)
+        MyBase.New(Cabecera, services)
     End Sub
 
     Public Sub New(ByVal UpdtCtx As Engine.BE.UpdatePackage)
