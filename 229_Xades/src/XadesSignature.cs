@@ -37,8 +37,7 @@ namespace Xades
         /// <returns>Certificate (null if no matching Certificate is found)</returns>
         private X509Certificate2 GetCertificadoPorDn(string dn)
         {
-            X509Certificate2 certificate = Utils.BuscarCertificadoPorDN(dn);
-            return certificate;
+            return Utils.BuscarCertificadoPorDN(dn);
         }
         
 		/// <summary>
@@ -53,9 +52,7 @@ namespace Xades
 				throw new Exception(Consts.ErrorCertificateNull);
 			}
 
-			string dn = certificate.Subject;
-
-			return dn;
+			return certificate.Subject;
 		}
 
         /// <summary>
@@ -109,9 +106,7 @@ namespace Xades
         /// <returns>X509Certificate2</returns>
         public X509Certificate2 ObtenerCertificadoDeFirma(XmlDocument xmlDocument){
         
-        	X509Certificate2 certificadoFirma = Utils.getCertificado(xmlDocument);
-        	            
-            return certificadoFirma;
+        	return Utils.getCertificado(xmlDocument);
         }
         
         /// <summary>
@@ -124,9 +119,7 @@ namespace Xades
             
             string name = cert.Subject.Substring(cert.Subject.IndexOf("CN"));
             int comma = name.IndexOf(",");
-            string issuerName = name.Substring(0, comma);
-        	
-            return issuerName;
+            return name.Substring(0, comma);
         }
         
         /// <summary>
@@ -139,9 +132,7 @@ namespace Xades
             
             string name = cert.Issuer.Substring(cert.Issuer.IndexOf("CN"));
             int comma = name.IndexOf(",");
-            string firmanteName = name.Substring(0, comma);
-        	
-            return firmanteName;
+            return name.Substring(0, comma);
         }
         
         /// <summary>
@@ -344,8 +335,7 @@ namespace Xades
         /// <returns>URI from the OCSP server (if exists)</returns>
         public string obtenerOCSP(XmlDocument xmlDocument)
         {
-            string ocsp = Utils.getAIAOCSP(ObtenerCertificadoDeFirma(xmlDocument));
-            return ocsp;
+            return Utils.getAIAOCSP(ObtenerCertificadoDeFirma(xmlDocument));
         }
 		
         /// <summary>
@@ -378,8 +368,7 @@ namespace Xades
         /// <returns>AdES format (XAdES-C, XAdES-T or XAdES-XL)</returns>
         public string ObtenerTipoFirma(XmlDocument xmlDocument)
         {
-            string tipoFirma = Utils.StructureValidation(xmlDocument);
-			return tipoFirma;
+            return Utils.StructureValidation(xmlDocument);
 		}
 		
 	    /// <summary>
