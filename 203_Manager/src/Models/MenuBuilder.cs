@@ -35,8 +35,7 @@ namespace Manager.Models
 
         private static MenuItem GetMenuItem(Guid menuItemID)
         {
-            var menuItem = ModelRepository.GetModel<MenuItem>(mi => mi.MenuItemID.Equals(menuItemID));
-            return menuItem;
+            return ModelRepository.GetModel<MenuItem>(mi => mi.MenuItemID.Equals(menuItemID));
         }
 
         public static List<MenuItem> GetBaseItems(MenuItem item)

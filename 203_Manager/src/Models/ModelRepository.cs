@@ -35,9 +35,7 @@ namespace Manager.Models
             // Ids are taken lazily, so the related list is re-filtered for every model checked.
             IEnumerable<object> idList = GetList<TRelDataObject>(filter).Select(dat => linkRelProperty(dat));
 
-            IEnumerable<TModel> relations = GetList<TModel>(modelData => idList.Contains(linkProperty(modelData)));
-
-            return relations;
+            return GetList<TModel>(modelData => idList.Contains(linkProperty(modelData)));
         }
 
         public static IEnumerable<TModel> GetList<TModel>()

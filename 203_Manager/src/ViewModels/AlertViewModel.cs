@@ -167,8 +167,7 @@ namespace Manager.ViewModels
             // Extension classes are matched by interface name only, not by the interface type, so
             // a type from another assembly that implements an interface with the same name also
             // qualifies.
-            var lstTypes = typeArray.Where(objType => objType.GetInterface(typeof(Cyrinex.Expertis.Engine.BE.Alerts.IAlertExtension).Name) != null).ToList();
-            return lstTypes;
+            return typeArray.Where(objType => objType.GetInterface(typeof(Cyrinex.Expertis.Engine.BE.Alerts.IAlertExtension).Name) != null).ToList();
         }
         #endregion
 
