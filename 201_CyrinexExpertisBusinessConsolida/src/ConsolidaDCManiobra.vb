@@ -500,9 +500,7 @@ Public Class ConsolidaDCManiobra
 
         Dim paro As ParametroContabilidad
         paro = services.GetService(Of ParametroContabilidad)()
-        Dim cont As Boolean
-        cont = paro.Contabilidad
-        Return cont
+        Return paro.Contabilidad
     End Function
 
     ''' <summary>
