@@ -1879,9 +1879,7 @@ Partial Public Class OfertaComercialCabecera
     <Task()> Public Shared Function SeguimientoVentas(ByVal IDOfertaComercial As Integer, ByVal services As ServiceProvider) As DataTable
 
         If IDOfertaComercial > 0 Then
-            Dim dtVentas As New DataTable("Ventas")
-            dtVentas = New DataEngine().Filter("vNegOfertaComercialSeguimientoVenta", New NumberFilterItem("IDOfertaComercial", IDOfertaComercial))
-            Return dtVentas
+            Return New DataEngine().Filter("vNegOfertaComercialSeguimientoVenta", New NumberFilterItem("IDOfertaComercial", IDOfertaComercial))
         Else
             Return Nothing
         End If
@@ -1891,9 +1889,7 @@ Partial Public Class OfertaComercialCabecera
     <Task()> Public Shared Function SeguimientoCompras(ByVal IDOfertaComercial As Integer, ByVal services As ServiceProvider) As DataTable
 
         If IDOfertaComercial > 0 Then
-            Dim dtCompras As New DataTable("Compras")
-            dtCompras = New DataEngine().Filter("vNegOfertaComercialSeguimientoCompra", New NumberFilterItem("IDOfertaComercial", IDOfertaComercial))
-            Return dtCompras
+            Return New DataEngine().Filter("vNegOfertaComercialSeguimientoCompra", New NumberFilterItem("IDOfertaComercial", IDOfertaComercial))
         Else
             Return Nothing
         End If
@@ -1903,9 +1899,7 @@ Partial Public Class OfertaComercialCabecera
     <Task()> Public Shared Function SeguimientoProyectos(ByVal IDOfertaComercial As Integer, ByVal services As ServiceProvider) As DataTable
 
         If IDOfertaComercial > 0 Then
-            Dim dtProyectos As New DataTable("Proyectos")
-            dtProyectos = New DataEngine().Filter("vNegOfertaComercialSeguimientoProyectos", New NumberFilterItem("IDOfertaComercial", IDOfertaComercial))
-            Return dtProyectos
+            Return New DataEngine().Filter("vNegOfertaComercialSeguimientoProyectos", New NumberFilterItem("IDOfertaComercial", IDOfertaComercial))
 
         Else
             Return Nothing
