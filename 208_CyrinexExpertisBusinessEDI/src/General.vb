@@ -25,10 +25,7 @@ Friend Module General
         Hora = Trim(Value.Substring(8, 2))
         Minuto = Trim(Value.Substring(10, 2))
       End If
-      Dim f As DateTime
-
-      f = New DateTime(Anno, Mes, Dia, Hora, Minuto, 0)
-      Return f
+      Return New DateTime(Anno, Mes, Dia, Hora, Minuto, 0)
     Else
       Return Nothing
     End If
