@@ -56,7 +56,7 @@ Partial Public Class ServiciosSII
 
                 ' Conexión y proceso del primer punto de información
                 Dim OpTrascendenciaTributaria As New Application.ERP.SII.ControladorServicio.OpTrascendenciaTributaria
-                Dim mensaje As Object = CType(OpTrascendenciaTributaria.ConvertirConsultaOpTrib(resultado.RegistrosCI), Object)
+                Dim mensaje As Object = OpTrascendenciaTributaria.ConvertirConsultaOpTrib(resultado.RegistrosCI)
                 Dim dgr As New DataGrabarFichero(mensaje, Business.SII.enumSIIServicios.OpTrascendenciaTributaria, Business.SII.enumSIITipoOperacion.Consultar, False, "")
                 Dim resSF As DataGrabarFicheroResult = GrabarFichero(dgr)
 
@@ -124,7 +124,7 @@ Partial Public Class ServiciosSII
                         iv = New Business.SII.OpTrascendenciaTributaria.LRFiltroCobrosMetalicoTypeClavePaginacion
                         iv.Contraparte = rpta.DatosCobroMetalico.Contraparte
                     End If
-                    Dim rm As Object = CType(OpTrascendenciaTributaria.ConvertirRespuesta(respuesta, GetType(Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRCobrosMetalicoType)), Object)
+                    Dim rm As Object = OpTrascendenciaTributaria.ConvertirRespuesta(respuesta, GetType(Business.SII.OpTrascendenciaTributaria.RespuestaConsultaLRCobrosMetalicoType))
 
                     ' The same idSIIControlEnvio written to the control row is passed to the
                     ' response handling, linking the results to that submission.
@@ -192,7 +192,7 @@ Partial Public Class ServiciosSII
 
                 ' Conexión y proceso del primer punto de información
                 Dim OpTrascendenciaTributaria As New Application.ERP.SII.ControladorServicio.OpTrascendenciaTributaria
-                Dim mensaje As Object = CType(OpTrascendenciaTributaria.ConvertirAnulacionOpTrib(RespuestaCofiguracion.RegsBajas), Object)
+                Dim mensaje As Object = OpTrascendenciaTributaria.ConvertirAnulacionOpTrib(RespuestaCofiguracion.RegsBajas)
                 Dim dgr As New DataGrabarFichero(mensaje, Business.SII.enumSIIServicios.OpTrascendenciaTributaria, Business.SII.enumSIITipoOperacion.Borrar, _
                                                  False, "")
                 Dim resSF As DataGrabarFicheroResult = GrabarFichero(dgr)
@@ -245,7 +245,7 @@ Partial Public Class ServiciosSII
                                                          True, resSF.RutaFicheroProcesado)
                     Dim resSFRpta As DataGrabarFicheroResult = GrabarFichero(dgrRpta)
 
-                    Dim rm As Object = CType(OpTrascendenciaTributaria.ConvertirRespuesta(respuesta, GetType(Business.SII.OpTrascendenciaTributaria.RespuestaLRBajaIMetalicoType)), Object)
+                    Dim rm As Object = OpTrascendenciaTributaria.ConvertirRespuesta(respuesta, GetType(Business.SII.OpTrascendenciaTributaria.RespuestaLRBajaIMetalicoType))
                     Dim resRpta As New Business.SII.DataTratarRespuestaBajaCobrosMetalico(idSIIControlEnvio, resSFRpta.RutaFicheroProcesado, _
                                                                CType(rm, Business.SII.OpTrascendenciaTributaria.RespuestaLRBajaIMetalicoType), RespuestaCofiguracion.RegsExpertis)
                     ' The log from handling the response is merged, so one log covers every block.

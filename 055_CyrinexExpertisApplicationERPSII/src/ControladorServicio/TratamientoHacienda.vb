@@ -55,15 +55,15 @@ Namespace ControladorServicio
     Public Function ConvertirSuministroFR(ByVal obj As Cyrinex.Expertis.Business.SII.FacturasRecibidas.SuministroLRFacturasRecibidas) As Object
       If _ref = enumSIIHacienda.Araba Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.SuministroLRFacturasRecibidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.SuministroLRFacturasRecibidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.SuministroLRFacturasRecibidas)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Bizkaia Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.SuministroLRFacturasRecibidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.SuministroLRFacturasRecibidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.SuministroLRFacturasRecibidas)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Gipuzkoa Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.SuministroLRFacturasRecibidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.SuministroLRFacturasRecibidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.SuministroLRFacturasRecibidas)
+        Return subc
 
       Else
         Return obj
@@ -115,15 +115,15 @@ Namespace ControladorServicio
     Public Function ConvertirConsultaFR(ByVal obj As Cyrinex.Expertis.Business.SII.FacturasRecibidas.LRConsultaRecibidasType) As Object
       If _ref = enumSIIHacienda.Araba Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.LRConsultaRecibidasType = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.LRConsultaRecibidasType))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.LRConsultaRecibidasType)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Bizkaia Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.LRConsultaRecibidasType = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.LRConsultaRecibidasType))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.LRConsultaRecibidasType)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Gipuzkoa Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.LRConsultaRecibidasType = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.LRConsultaRecibidasType))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.LRConsultaRecibidasType)
+        Return subc
 
       Else
         Return obj
@@ -175,15 +175,15 @@ Namespace ControladorServicio
     Public Function ConvertirAnulacionFR(ByVal obj As Cyrinex.Expertis.Business.SII.FacturasRecibidas.BajaLRFacturasRecibidas) As Object
       If _ref = enumSIIHacienda.Araba Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.BajaLRFacturasRecibidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.BajaLRFacturasRecibidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.araba.BajaLRFacturasRecibidas)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Bizkaia Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.BajaLRFacturasRecibidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.BajaLRFacturasRecibidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.bizkaia.BajaLRFacturasRecibidas)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Gipuzkoa Then
         Dim subc As Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.BajaLRFacturasRecibidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.BajaLRFacturasRecibidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.FacturasRecibidas.gipuzkoa.BajaLRFacturasRecibidas)
+        Return subc
 
       Else
         Return obj
@@ -240,15 +240,15 @@ Namespace ControladorServicio
     Public Function ConvertirSuministroCobros(ByVal obj As Cyrinex.Expertis.Business.SII.CobrosEmitidos.SuministroLRCobrosEmitidas) As Object
       If _ref = enumSIIHacienda.Araba Then
         Dim subc As Cyrinex.Expertis.Business.SII.CobrosEmitidos.araba.SuministroLRCobrosEmitidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.CobrosEmitidos.araba.SuministroLRCobrosEmitidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.CobrosEmitidos.araba.SuministroLRCobrosEmitidas)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Bizkaia Then
         Dim subc As Cyrinex.Expertis.Business.SII.CobrosEmitidos.bizkaia.SuministroLRCobrosEmitidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.CobrosEmitidos.bizkaia.SuministroLRCobrosEmitidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.CobrosEmitidos.bizkaia.SuministroLRCobrosEmitidas)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Gipuzkoa Then
         Dim subc As Cyrinex.Expertis.Business.SII.CobrosEmitidos.gipuzkoa.SuministroLRCobrosEmitidas = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.CobrosEmitidos.gipuzkoa.SuministroLRCobrosEmitidas))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.CobrosEmitidos.gipuzkoa.SuministroLRCobrosEmitidas)
+        Return subc
 
       Else
         Return obj
@@ -300,15 +300,15 @@ Namespace ControladorServicio
     Public Function ConvertirConsultaCobros(ByVal obj As Cyrinex.Expertis.Business.SII.CobrosEmitidos.ConsultaCobrosType) As Object
       If _ref = enumSIIHacienda.Araba Then
         Dim subc As Cyrinex.Expertis.Business.SII.CobrosEmitidos.araba.ConsultaCobrosType = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.CobrosEmitidos.araba.ConsultaCobrosType))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.CobrosEmitidos.araba.ConsultaCobrosType)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Bizkaia Then
         Dim subc As Cyrinex.Expertis.Business.SII.CobrosEmitidos.bizkaia.ConsultaCobrosType = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.CobrosEmitidos.bizkaia.ConsultaCobrosType))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.CobrosEmitidos.bizkaia.ConsultaCobrosType)
+        Return subc
 
       ElseIf _ref = enumSIIHacienda.Gipuzkoa Then
         Dim subc As Cyrinex.Expertis.Business.SII.CobrosEmitidos.gipuzkoa.ConsultaCobrosType = General.Convertir(obj, GetType(Cyrinex.Expertis.Business.SII.CobrosEmitidos.gipuzkoa.ConsultaCobrosType))
-        Return CType(subc, Cyrinex.Expertis.Business.SII.CobrosEmitidos.gipuzkoa.ConsultaCobrosType)
+        Return subc
 
       Else
         Return obj
