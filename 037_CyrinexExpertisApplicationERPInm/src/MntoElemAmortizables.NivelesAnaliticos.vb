@@ -1,5 +1,5 @@
 
-' The element's calls to the business rules and the analytic levels of its analytic split (EVENTS.md): with levels configured (parameter
+' The element's calls to the business rules and the analytic levels of its analytic split: with levels configured (parameter
 ' NIVANALIT), SubGrid holds the levels (IDAnalitica1-5) of the current line's cost centre; a click on a
 ' level opens its search, the search of a level below the first offers only the codes related to the
 ' level above (AnaliticaR12..R45, where such relations are kept), and the code chosen becomes the
