@@ -2,7 +2,7 @@ Option Compare Text
 
 Imports Cyrinex.Expertis.Business.Obra
 
-' The sale card's handlers its designer and the program call for (../shared/EVENTS.md): the enums of its
+' The sale card's handlers its designer and the program call for: the enums of its
 ' combo and grids, the payment schedule's total handed to the business rules, the customer's banks, the
 ' contract documents, the state of the record shown.
 Partial Public Class MntoFichaVenta
