@@ -356,41 +356,41 @@ Partial Public Class MntoOT
             TotalesGastosControl(GridGastosCtrl, New System.EventArgs)
 
             'Pestaña Resumen Previsto
-            nbxTotalMODPrev.Value = CType(nbxGridMODImp.Value, Object)
-            nbxTotalMODHorasPrev.Value = CType(nbxGridMODHoras.Value, Object)
+            nbxTotalMODPrev.Value = nbxGridMODImp.Value
+            nbxTotalMODHorasPrev.Value = nbxGridMODHoras.Value
 
             ' The contractor total is read straight from the ImporteA column sum, not from a
             ' per-grid box.
-            nbxTotalContrataPrev.Value = CType(GridContratas.GetTotal(GridContratas.Columns("ImporteA"), Janus.Windows.GridEX.AggregateFunction.Sum), Object)
-            nbxTotalContrataHorasPrev.Value = CType(nbxGridContratasHoras.Value, Object)
+            nbxTotalContrataPrev.Value = GridContratas.GetTotal(GridContratas.Columns("ImporteA"), Janus.Windows.GridEX.AggregateFunction.Sum)
+            nbxTotalContrataHorasPrev.Value = nbxGridContratasHoras.Value
 
-            nbxTotalMatPrev.Value = CType(nbxGridMat.Value, Object)
-            nbxTotalGastosPrev.Value = CType(nbxGridGastos.Value, Object)
+            nbxTotalMatPrev.Value = nbxGridMat.Value
+            nbxTotalGastosPrev.Value = nbxGridGastos.Value
 
             ' Stoppage cost adds the labour and contractor stoppages, for example 120 + 80 =
             ' 200. The hours below are added the same way.
-            nbxTotalParadaPrev.Value = CDbl(CType(nbxGridMODImpParada.Value, Object)) + CDbl(CType(nbxGridContratasImpParadas.Value, Object))
-            nbxTotalParadaHorasPrev.Value = CDbl(CType(nbxGridMODParada.Value, Object)) + CDbl(CType(nbxGridContratasParadas.Value, Object))
+            nbxTotalParadaPrev.Value = CDbl(nbxGridMODImpParada.Value) + CDbl(nbxGridContratasImpParadas.Value)
+            nbxTotalParadaHorasPrev.Value = CDbl(nbxGridMODParada.Value) + CDbl(nbxGridContratasParadas.Value)
 
             '-----Pestaña Resumen Control-------------------------------------------------------------------------------------------------
-            nbxTotalMODReal.Value = CType(nbxGridMODCtlImp.Value, Object)
-            nbxTotalMODHorasReal.Value = CType(nbxGridMODCtlHoras.Value, Object)
+            nbxTotalMODReal.Value = nbxGridMODCtlImp.Value
+            nbxTotalMODHorasReal.Value = nbxGridMODCtlHoras.Value
 
-            nbxTotalContrataReal.Value = CType(GridContratasCtrl.GetTotal(GridContratasCtrl.Columns("ImporteA"), Janus.Windows.GridEX.AggregateFunction.Sum), Object)
-            nbxTotalContrataHorasReal.Value = CType(nbxGridContratasCtlHoras.Value, Object)
+            nbxTotalContrataReal.Value = GridContratasCtrl.GetTotal(GridContratasCtrl.Columns("ImporteA"), Janus.Windows.GridEX.AggregateFunction.Sum)
+            nbxTotalContrataHorasReal.Value = nbxGridContratasCtlHoras.Value
 
-            nbxTotalMatReal.Value = CType(nbxGridMatCtl.Value, Object)
-            nbxTotalGastosReal.Value = CType(nbxGridGastosCtl.Value, Object)
+            nbxTotalMatReal.Value = nbxGridMatCtl.Value
+            nbxTotalGastosReal.Value = nbxGridGastosCtl.Value
 
-            nbxTotalParadaReal.Value = CDbl(CType(nbxGridMODCtlImpParada.Value, Object)) + CDbl(CType(nbxGridContratasCtlImpParadas.Value, Object))
-            nbxTotalParadaHorasReal.Value = CDbl(CType(nbxGridMODCtlParada.Value, Object)) + CDbl(CType(nbxGridContratasCtlParadas.Value, Object))
+            nbxTotalParadaReal.Value = CDbl(nbxGridMODCtlImpParada.Value) + CDbl(nbxGridContratasCtlImpParadas.Value)
+            nbxTotalParadaHorasReal.Value = CDbl(nbxGridMODCtlParada.Value) + CDbl(nbxGridContratasCtlParadas.Value)
 
             'Pestaña Resumen general
-            nbxTotalPrev.Value = CDbl(CType(nbxTotalMODPrev.Value, Object)) + CDbl(CType(nbxTotalContrataPrev.Value, Object)) + CDbl(CType(nbxTotalMatPrev.Value, Object)) + CDbl(CType(nbxTotalGastosPrev.Value, Object)) + CDbl(CType(nbxTotalParadaPrev.Value, Object))
-            nbxTotalHorasPrev.Value = CDbl(CType(nbxTotalMODHorasPrev.Value, Object)) + CDbl(CType(nbxTotalContrataHorasPrev.Value, Object)) + CDbl(CType(nbxTotalParadaHorasPrev.Value, Object))
+            nbxTotalPrev.Value = CDbl(nbxTotalMODPrev.Value) + CDbl(nbxTotalContrataPrev.Value) + CDbl(nbxTotalMatPrev.Value) + CDbl(nbxTotalGastosPrev.Value) + CDbl(nbxTotalParadaPrev.Value)
+            nbxTotalHorasPrev.Value = CDbl(nbxTotalMODHorasPrev.Value) + CDbl(nbxTotalContrataHorasPrev.Value) + CDbl(nbxTotalParadaHorasPrev.Value)
 
-            nbxTotalReal.Value = CDbl(CType(nbxTotalMODReal.Value, Object)) + CDbl(CType(nbxTotalContrataReal.Value, Object)) + CDbl(CType(nbxTotalMatReal.Value, Object)) + CDbl(CType(nbxTotalGastosReal.Value, Object)) + CDbl(CType(nbxTotalParadaReal.Value, Object))
-            nbxTotalHorasReal.Value = CDbl(CType(nbxTotalMODHorasReal.Value, Object)) + CDbl(CType(nbxTotalContrataHorasReal.Value, Object)) + CDbl(CType(nbxTotalParadaHorasReal.Value, Object))
+            nbxTotalReal.Value = CDbl(nbxTotalMODReal.Value) + CDbl(nbxTotalContrataReal.Value) + CDbl(nbxTotalMatReal.Value) + CDbl(nbxTotalGastosReal.Value) + CDbl(nbxTotalParadaReal.Value)
+            nbxTotalHorasReal.Value = CDbl(nbxTotalMODHorasReal.Value) + CDbl(nbxTotalContrataHorasReal.Value) + CDbl(nbxTotalParadaHorasReal.Value)
         Else
             ' A new order has no lines, so every numeric box on the summary page is set to 0.
             ' The full type name must match exactly, so subclasses are not reset.
