@@ -279,8 +279,8 @@ Partial Public Class MntoPedidoVenta : Inherits SimpleMnto
         ' The sender's properties are read late-bound, so any form passed here must expose
         ' IDArticuloConfigurado and IDEvaluacion; an empty configured ID keeps the article
         ' saved before opening.
-        If Length(DirectCast(sender, Object).IDArticuloConfigurado) > 0 Then
-            mIDArticuloConfig = DirectCast(sender, Object).IDArticuloConfigurado
+        If Length(sender.IDArticuloConfigurado) > 0 Then
+            mIDArticuloConfig = sender.IDArticuloConfigurado
         End If
         If Not mIDArticuloConfig = mOriginalValueArticulo Then
             ' Si el que viene del configurador es el mismo articulo padre que venia originalmente no hago ningun cambio
@@ -291,8 +291,8 @@ Partial Public Class MntoPedidoVenta : Inherits SimpleMnto
             Me.gridLineaPedido.InvokeBusinessRules("QPedida", 1, mOriginalValueQPedida)
         End If
         ' An evaluation ID is stored only when the line has none, with null treated as 0.
-        If Length(DirectCast(sender, Object).IDEvaluacion) > 0 AndAlso Nz(Me.gridLineaPedido.Value("IDEvaluador"), 0) = 0 Then
-            Me.gridLineaPedido.SetValue("IDEvaluador", DirectCast(sender, Object).IDEvaluacion)
+        If Length(sender.IDEvaluacion) > 0 AndAlso Nz(Me.gridLineaPedido.Value("IDEvaluador"), 0) = 0 Then
+            Me.gridLineaPedido.SetValue("IDEvaluador", sender.IDEvaluacion)
         End If
         ' The flag is True for a new row.
         blnMal = Not Me.ValidarUpdate(Me.gridLineaPedido.Row = -1)
