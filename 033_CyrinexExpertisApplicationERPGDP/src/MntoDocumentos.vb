@@ -215,8 +215,7 @@ Public Class MntoDocumentos
     End Sub
 
     Private Function LoadCampos(ByVal strEntity As String) As DataTable
-        Dim dt As DataTable = ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf DatosSistema.GetCampos, strEntity)
-        Return dt
+        Return ExpertisApp.ExecuteTask(Of String, DataTable)(AddressOf DatosSistema.GetCampos, strEntity)
     End Function
     Private Sub LoadDropCampos(ByVal dtxCampos As DataTable, ByVal strNomCol As String)
         With Me.GridEntidades
