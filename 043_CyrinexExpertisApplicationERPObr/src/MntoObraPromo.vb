@@ -60,14 +60,14 @@ Public Class MntoObraPromo
         ' previously shown record stay in place and are used for the descriptions below.
         If RecordsState <> Cyrinex.Expertis.Engine.UI.RecordsState.PendingNew Then
             If Cyrinex.Expertis.Engine.Length(Me.cbxFechaInicio.Value) > 0 Then
-                mEjercicioActual = CType(Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of Date, String)(AddressOf EjercicioContable.Predeterminado, CDate(Me.cbxFechaInicio.Value)), String)
+                mEjercicioActual = Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of Date, String)(AddressOf EjercicioContable.Predeterminado, CDate(Me.cbxFechaInicio.Value))
                 If Cyrinex.Expertis.Engine.Length(mEjercicioActual) <> 0 Then
-                    mDigitosAuxiliar = CInt(Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf EjercicioContable.GetNDigitosAuxiliar, mEjercicioActual))
+                    mDigitosAuxiliar = Cyrinex.Expertis.Engine.UI.ExpertisApp.ExecuteTask(Of String, Integer)(AddressOf EjercicioContable.GetNDigitosAuxiliar, mEjercicioActual)
                 End If
             End If
-            ulDescCCAnticipo.Text = CType(CommonMembers.DescripcionCContable(mEjercicioActual, CType(AdvCCAnticipo.Text, String)), String)
-            ulDescCCPrestamoHip.Text = CType(CommonMembers.DescripcionCContable(mEjercicioActual, CType(AdvCCPrestamoHip.Text, String)), String)
-            ulDescCCCompCliente.Text = CType(CommonMembers.DescripcionCContable(mEjercicioActual, CType(AdvCCCompCliente.Text, String)), String)
+            ulDescCCAnticipo.Text = CommonMembers.DescripcionCContable(mEjercicioActual, AdvCCAnticipo.Text)
+            ulDescCCPrestamoHip.Text = CommonMembers.DescripcionCContable(mEjercicioActual, AdvCCPrestamoHip.Text)
+            ulDescCCCompCliente.Text = CommonMembers.DescripcionCContable(mEjercicioActual, AdvCCCompCliente.Text)
 
         End If
 
@@ -82,14 +82,14 @@ Public Class MntoObraPromo
         Dim alta As AltaPlanContable = New AltaPlanContable
         ' Each account is checked only while nothing has cancelled the save, so the first
         ' invalid account stops the rest. Empty accounts are not checked.
-        If Not e.Cancel AndAlso Cyrinex.Expertis.Engine.Length(CType(Me.AdvCCAnticipo.Text, String)) > 0 Then
-            e.Cancel = Not (alta.ValidaCuentaContable(CType(Me.AdvCCAnticipo.Text, String), mEjercicioActual, Me.txtDescObra.Text, False, ""))
+        If Not e.Cancel AndAlso Cyrinex.Expertis.Engine.Length(Me.AdvCCAnticipo.Text) > 0 Then
+            e.Cancel = Not (alta.ValidaCuentaContable(Me.AdvCCAnticipo.Text, mEjercicioActual, Me.txtDescObra.Text, False, ""))
         End If
-        If Not e.Cancel AndAlso Cyrinex.Expertis.Engine.Length(CType(Me.AdvCCPrestamoHip.Text, String)) > 0 Then
-            e.Cancel = Not (alta.ValidaCuentaContable(CType(Me.AdvCCPrestamoHip.Text, String), mEjercicioActual, Me.txtDescObra.Text, False, ""))
+        If Not e.Cancel AndAlso Cyrinex.Expertis.Engine.Length(Me.AdvCCPrestamoHip.Text) > 0 Then
+            e.Cancel = Not (alta.ValidaCuentaContable(Me.AdvCCPrestamoHip.Text, mEjercicioActual, Me.txtDescObra.Text, False, ""))
         End If
-        If Not e.Cancel AndAlso Cyrinex.Expertis.Engine.Length(CType(Me.AdvCCCompCliente.Text, String)) > 0 Then
-            e.Cancel = Not (alta.ValidaCuentaContable(CType(Me.AdvCCCompCliente.Text, String), mEjercicioActual, Me.txtDescObra.Text, False, ""))
+        If Not e.Cancel AndAlso Cyrinex.Expertis.Engine.Length(Me.AdvCCCompCliente.Text) > 0 Then
+            e.Cancel = Not (alta.ValidaCuentaContable(Me.AdvCCCompCliente.Text, mEjercicioActual, Me.txtDescObra.Text, False, ""))
         End If
     End Sub
 
@@ -130,18 +130,18 @@ Public Class MntoObraPromo
         ' The account is first expanded with the exercise's auxiliary digit count. The
         ' description is then looked up on the expanded code, so these two steps must stay in
         ' this order.
-        Me.AdvCCAnticipo.Text = CommonMembers.PuntoPorCero(CType(Me.AdvCCAnticipo.Text, String), mDigitosAuxiliar, mEjercicioActual)
-        Me.ulDescCCAnticipo.Text = CType(CommonMembers.DescripcionCContable(mEjercicioActual, CType(AdvCCAnticipo.Text, String)), String)
+        Me.AdvCCAnticipo.Text = CommonMembers.PuntoPorCero(Me.AdvCCAnticipo.Text, mDigitosAuxiliar, mEjercicioActual)
+        Me.ulDescCCAnticipo.Text = CommonMembers.DescripcionCContable(mEjercicioActual, AdvCCAnticipo.Text)
     End Sub
 
     Private Sub AdvCCPrestamoHip_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdvCCPrestamoHip.Leave
-        Me.AdvCCPrestamoHip.Text = CommonMembers.PuntoPorCero(CType(Me.AdvCCPrestamoHip.Text, String), mDigitosAuxiliar, mEjercicioActual)
-        Me.ulDescCCPrestamoHip.Text = CType(CommonMembers.DescripcionCContable(mEjercicioActual, CType(AdvCCPrestamoHip.Text, String)), String)
+        Me.AdvCCPrestamoHip.Text = CommonMembers.PuntoPorCero(Me.AdvCCPrestamoHip.Text, mDigitosAuxiliar, mEjercicioActual)
+        Me.ulDescCCPrestamoHip.Text = CommonMembers.DescripcionCContable(mEjercicioActual, AdvCCPrestamoHip.Text)
     End Sub
 
     Private Sub AdvCCCompCliente_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdvCCCompCliente.Leave
-        Me.AdvCCCompCliente.Text = CommonMembers.PuntoPorCero(CType(Me.AdvCCCompCliente.Text, String), mDigitosAuxiliar, mEjercicioActual)
-        Me.ulDescCCCompCliente.Text = CType(CommonMembers.DescripcionCContable(mEjercicioActual, CType(AdvCCCompCliente.Text, String)), String)
+        Me.AdvCCCompCliente.Text = CommonMembers.PuntoPorCero(Me.AdvCCCompCliente.Text, mDigitosAuxiliar, mEjercicioActual)
+        Me.ulDescCCCompCliente.Text = CommonMembers.DescripcionCContable(mEjercicioActual, AdvCCCompCliente.Text)
     End Sub
 
     Private Sub cmdContratoWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContratoWord.Click
