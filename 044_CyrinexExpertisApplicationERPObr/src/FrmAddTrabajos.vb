@@ -72,8 +72,8 @@ Public Class FrmAddTrabajos
         drNuevo("FechaFin") = dtpFechaFin.Value.Date
         drNuevo("Facturable") = chkFacturable.Checked
         drNuevo("NoAcumular") = NoAcumular
-        drNuevo("TipoLinea") = 0
-        drNuevo("Estado") = 0
+        drNuevo("TipoLinea") = CInt(enumTipoLineaTrabajo.Trabajo)
+        drNuevo("Estado") = CInt(enumotEstado.Pendiente)
         Return drNuevo
     End Function
 

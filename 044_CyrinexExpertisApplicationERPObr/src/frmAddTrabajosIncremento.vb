@@ -46,7 +46,7 @@ Public Class frmAddTrabajosIncremento
         drNuevo("Facturable") = Length(IDCliente) > 0
         drNuevo("NoAcumular") = NoAcumular
         drNuevo("TipoLinea") = CInt(enumTipoLineaTrabajo.Incremento)
-        drNuevo("Estado") = 0
+        drNuevo("Estado") = CInt(enumotEstado.Pendiente)
         Return drNuevo
     End Function
 
