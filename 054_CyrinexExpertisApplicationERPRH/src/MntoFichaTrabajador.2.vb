@@ -585,7 +585,7 @@ Partial Public Class MntoFichaTrabajador
                     End If
 
                     ' Comprobación de si el último contrato de la Ficha del Operario está de Alta
-                ElseIf infoContrato.Estado = 1 Then
+                ElseIf infoContrato.Estado = enumRHEstadoOperario.rhOpAlta Then
                     If ExpertisApp.GenerateMessage("El Operario ya tiene un contrato de alta. El nuevo contrato pasará a ser el contrato activo. ¿Desea continuar?",
                           MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.No Then
                         ' Declining cancels the new contract. Answering Yes lets the new contract

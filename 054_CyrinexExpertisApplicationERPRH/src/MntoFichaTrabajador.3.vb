@@ -57,7 +57,7 @@ Partial Public Class MntoFichaTrabajador
             ElseIf (oContratoInfo.ITAbierta) Then
                 ExpertisApp.GenerateMessage("El Operario ya tiene una IT abierta.",
                                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf oContratoInfo.Estado = 0 Then
+            ElseIf oContratoInfo.Estado = enumRHEstadoOperario.rhOpBaja Then
                 ExpertisApp.GenerateMessage("El Operario no tiene Contrato, está de baja.",
                                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ElseIf CInt(oContratoInfo.IdOpContrato) = 0 Then
