@@ -212,7 +212,7 @@ Public Class CIGestionDeSolicitud
                 Case enumAccion.DenegarSolicitud
                     Dim ep As New Compra.SolicitudCompraLinea.DataSolicitud()
                     ep.dt = dt
-                    ep.Estado = 3
+                    ep.Estado = Business.BusinessEnum.enumscEstado.scDenegada
                     ExpertisApp.ExecuteTask(Of Compra.SolicitudCompraLinea.DataSolicitud, DataTable)(AddressOf Compra.SolicitudCompraLinea.ActualizarSolicitudCompraLinea, ep)
                     Cursor = Cursors.Default
                     ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
