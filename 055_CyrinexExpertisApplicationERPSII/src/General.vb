@@ -168,8 +168,7 @@ Public Module General
 
         Dim writer As System.Xml.XmlTextWriter = New System.Xml.XmlTextWriter(RutaFichero, System.Text.Encoding.UTF8)
         Try
-            Dim formatting As System.Xml.Formatting = System.Xml.Formatting.Indented
-            writer.Formatting = formatting
+            writer.Formatting = System.Xml.Formatting.Indented
             Dim oXmlSerializer As New XmlSerializer(data.ObjetoGrabar.GetType)
             ' A single empty qualified name in the namespace list stops XmlSerializer from adding
             ' the xsi and xsd declarations to the root element.
