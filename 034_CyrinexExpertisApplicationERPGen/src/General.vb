@@ -534,7 +534,7 @@ Public Class General
             Next
 
             ' Only the first detail row's TipoSalida decides whether EncodingXML is shown.
-            If dtDeclaOut.Rows(0).Item("TipoSalida") = 1 Then
+            If dtDeclaOut.Rows(0).Item("TipoSalida") = CInt(enumTipoSalidaFicheroDeclaracion.Electronico) Then
                 GridForm.Columns("EncodingXML").Visible = True
             End If
         Else
