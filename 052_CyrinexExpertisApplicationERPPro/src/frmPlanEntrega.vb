@@ -40,9 +40,9 @@ Public Class frmPlanEntrega
         Dim objRow As DataRow
         Dim dtAux As New DataTable
         Dim drPC() As DataRow
-        Dim drPCAsc() As DataRow
-        Dim iMesMax, iMesMin, iYear As Integer
-        Dim blnMesActual As Boolean
+        Dim drPCDesc() As DataRow
+        Dim iYearMax, iYearMin, iYear As Integer
+        Dim blnYearActual As Boolean
 
         dtAux.Clear()
         dtAux.Columns.Add("Year", GetType(Integer))
@@ -54,19 +54,19 @@ Public Class frmPlanEntrega
 
             dtPCLinea = objPCLinea.Filter(New FilterItem("IDPrograma", FilterOperator.Equal, mstrIDPrograma, FilterType.String), Nothing, Nothing)
             If dtPCLinea IsNot Nothing AndAlso dtPCLinea.Rows.Count > 0 Then
-                ' drPC is ascending and drPCAsc is descending, so the first row of each gives the
+                ' drPC is ascending and drPCDesc is descending, so the first row of each gives the
                 ' earliest and latest delivery year.
                 drPC = dtPCLinea.Select("", "FechaEntrega ASC")
-                drPCAsc = dtPCLinea.Select("", "FechaEntrega DESC")
+                drPCDesc = dtPCLinea.Select("", "FechaEntrega DESC")
 
-                If drPC.Length > 0 AndAlso drPCAsc.Length > 0 Then
-                    iMesMin = CDate(drPC(0)("FechaEntrega")).Year
-                    iMesMax = CDate(drPCAsc(0)("FechaEntrega")).Year
+                If drPC.Length > 0 AndAlso drPCDesc.Length > 0 Then
+                    iYearMin = CDate(drPC(0)("FechaEntrega")).Year
+                    iYearMax = CDate(drPCDesc(0)("FechaEntrega")).Year
 
                     ' There is one entry per year in the range, gaps included. An earliest year
                     ' two below the latest gives three entries.
-                    For iYear = iMesMin To iMesMax
-                        If iYear = Date.Today.Year Then blnMesActual = True
+                    For iYear = iYearMin To iYearMax
+                        If iYear = Date.Today.Year Then blnYearActual = True
                         objRow = dtAux.NewRow
                         objRow("Year") = iYear
                         dtAux.Rows.Add(objRow)
@@ -74,7 +74,7 @@ Public Class frmPlanEntrega
 
                     ' The current year is appended after the range, so the list is out of order
                     ' when that year falls outside it.
-                    If Not blnMesActual Then
+                    If Not blnYearActual Then
                         objRow = dtAux.NewRow
                         objRow("Year") = Date.Today.Year
                         dtAux.Rows.Add(objRow)
