@@ -52,7 +52,7 @@ Public Class MntoFuentesRiesgos
     End Sub
 
     Private Sub Grid_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles Grid.EditingCell
-        With CType(Grid, Grid)
+        With Grid
             Select Case e.Column.Key
                 Case "IdFuente"
                     ' A key cell stays editable only on row -1 or while empty, so a saved IdFuente
@@ -75,7 +75,7 @@ Public Class MntoFuentesRiesgos
     End Sub
 
     Private Sub GridRiesgos_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles GridRiesgos.EditingCell
-        With CType(GridRiesgos, Grid)
+        With GridRiesgos
             Select Case e.Column.Key
                 Case "IdRiesgo"
                     ' Same rule for IdRiesgo.

@@ -152,7 +152,7 @@ Public Class MntoPlantillasRiesgo
     End Sub
 
     Private Sub Grid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.Click
-        With CType(Me.Grid, Cyrinex.Expertis.Engine.UI.Grid)
+        With Me.Grid
             Dim area As Janus.Windows.GridEX.GridArea = .HitTest
             ' Click fires anywhere on the grid. Only cells and row headers can open the text
             ' editor.
