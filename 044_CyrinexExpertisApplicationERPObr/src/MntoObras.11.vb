@@ -241,7 +241,7 @@ Partial Public Class MntoObras
         Dim blnDatosObra As Boolean = (Not IsNothing(dtTrabajos) AndAlso dtTrabajos.Rows.Count > 0)
         If blnDatosObra = True Then
             ' Only the grid view reacts to a change of structure option.
-            Select Case CBool(Me.rbtVerGrid.Checked)
+            Select Case Me.rbtVerGrid.Checked
                 Case True
                     'Si ha pulsado la estructura por pila...
                     Me.pnlVerTrabajosGrid.Visible = (rbtPorNivelTrabajos.Checked Or rbtPorMultinivelTrabajos.Checked)
