@@ -81,10 +81,10 @@ Partial Public Class frmRepartoRentabilidad
         ' Passes the enum's type name to PopulateValueList, and both grids get the same
         ' TipoPartida list.
         values = [Enum].ToObject(GetType(Business.BusinessEnum.TipoPartida), 0).GetType.Name
-        EnumData.PopulateValueList(values, CType(Me.GridRepartoCliente, GridBase).Columns.Item("TipoPartida"))
+        EnumData.PopulateValueList(values, Me.GridRepartoCliente.Columns.Item("TipoPartida"))
 
         values = [Enum].ToObject(GetType(Business.BusinessEnum.TipoPartida), 0).GetType.Name
-        EnumData.PopulateValueList(values, CType(Me.GridRepartoArticulo, GridBase).Columns.Item("TipoPartida"))
+        EnumData.PopulateValueList(values, Me.GridRepartoArticulo.Columns.Item("TipoPartida"))
     End Sub
 
     Private Sub CreateDataSource()
@@ -94,19 +94,19 @@ Partial Public Class frmRepartoRentabilidad
         dt.Columns.Add("TipoPartida", GetType(Integer))
 
         'Cliente
-        CType(Me.GridRepartoCliente, GridBase).DataSource = dt.Copy
+        Me.GridRepartoCliente.DataSource = dt.Copy
 
         'Articulo 
-        CType(Me.GridRepartoArticulo, GridBase).DataSource = dt.Copy
+        Me.GridRepartoArticulo.DataSource = dt.Copy
 
         If Not Me.mPropuesta Is Nothing Then
             If Not Me.mPropuesta.PropCliente Is Nothing Then
                 ' The proposal tables are copied, so edits in the grid do not change
                 ' Propuesta's own tables until Aceptar sends the rows.
-                CType(Me.GridRepartoCliente, GridBase).DataSource = Me.mPropuesta.PropCliente.Copy
+                Me.GridRepartoCliente.DataSource = Me.mPropuesta.PropCliente.Copy
             End If
             If Not Me.mPropuesta.PropArticulo Is Nothing Then
-                CType(Me.GridRepartoArticulo, GridBase).DataSource = Me.mPropuesta.PropArticulo.Copy
+                Me.GridRepartoArticulo.DataSource = Me.mPropuesta.PropArticulo.Copy
             End If
         End If
 
@@ -118,8 +118,8 @@ Partial Public Class frmRepartoRentabilidad
 
         ' New rows take this grid's TipoPartida and 100 percent, so each row keeps its group
         ' after both tables are merged.
-        CType(g, GridBase).Columns.Item("TipoPartida").DefaultValue = CInt(TipoPartida)
-        CType(g, GridBase).Columns.Item("Porcentaje").DefaultValue = 100
+        g.Columns.Item("TipoPartida").DefaultValue = CInt(TipoPartida)
+        g.Columns.Item("Porcentaje").DefaultValue = 100
         g.Refresh()
 
     End Sub
@@ -157,8 +157,8 @@ Partial Public Class frmRepartoRentabilidad
             Me.DialogResult = DialogResult.OK
 
             'Poblamos la propuestaReparto 
-            Dim dt As DataTable = CType(CType(Me.GridRepartoCliente, GridBase).DataSource.Copy, DataTable)
-            Dim dt2 As List(Of DataRow) = CType(CType(Me.GridRepartoArticulo, GridBase).DataSource, DataTable).AsEnumerable.ToList
+            Dim dt As DataTable = CType(Me.GridRepartoCliente.DataSource.Copy, DataTable)
+            Dim dt2 As List(Of DataRow) = CType(Me.GridRepartoArticulo.DataSource, DataTable).AsEnumerable.ToList
             If dt2.Count > 0 Then
                 For Each dr As DataRow In dt2
                     dt.ImportRow(dr)
@@ -179,14 +179,14 @@ Partial Public Class frmRepartoRentabilidad
         Dim valido As Boolean = True
 
         Dim Porcentaje As Double
-        Porcentaje = CType(Me.GridRepartoArticulo.GetTotal(CType(Me.GridRepartoArticulo, GridBase).Columns("Porcentaje"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
+        Porcentaje = CType(Me.GridRepartoArticulo.GetTotal(Me.GridRepartoArticulo.Columns("Porcentaje"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
         If Porcentaje > 100 OrElse Porcentaje < 0 Then
             Dim strArticulo As String = ExpertisApp.Traslate("Artículo")
             ExpertisApp.GenerateMessage("El Porcentaje asignado por Partida de {0} debe ser un valor entre [0,100]. Revise sus datos.", MessageBoxButtons.OK, MessageBoxIcon.Information, Engine.[Global].Quoted(strArticulo))
             valido = False
         End If
 
-        Porcentaje = CType(Me.GridRepartoCliente.GetTotal(CType(Me.GridRepartoCliente, GridBase).Columns("Porcentaje"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
+        Porcentaje = CType(Me.GridRepartoCliente.GetTotal(Me.GridRepartoCliente.Columns("Porcentaje"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
         If Porcentaje > 100 OrElse Porcentaje < 0 Then
             Dim strCliente As String = ExpertisApp.Traslate("Cliente")
             ExpertisApp.GenerateMessage("El Porcentaje asignado por Partida de {0} debe ser un valor entre [0,100]. Revise sus datos.", MessageBoxButtons.OK, MessageBoxIcon.Information, Engine.[Global].Quoted(strCliente))
