@@ -119,7 +119,7 @@ Partial Public Class BdgEntradaVino
     ''' <param name="value"></param>
     ''' <returns></returns>
     ''' <remarks>
-    ''' Método corregido en la tarea 109488, para que muestre las posibles actualizaciones de los textos, que se den en Expertis con el robo
+    ''' Método corregido para que muestre las posibles actualizaciones de los textos, que se den en Expertis con el robo
     ''' </remarks>
     Protected Overridable Function TextoTipoVariable(ByVal value As Integer) As String
 

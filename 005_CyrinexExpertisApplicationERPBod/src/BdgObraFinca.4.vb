@@ -639,7 +639,7 @@ Partial Public Class BdgObraFinca
                 blnPintarTrabajos = False
         End Select
 
-        ' Bug 10597: Comienza a funcionar pulsar el botón Deshacer Cambios en la pestaña Planif
+        ' Comienza a funcionar pulsar el botón Deshacer Cambios en la pestaña Planif
         ' y salta una excepción
         blnRecordStateChanged = False
 

@@ -220,8 +220,7 @@ Partial Public Class AsientoNuevo
         If Not Grid.DataSource Is Nothing Then
             dtDatosAsiento = CType(Grid.DataSource, DataTable)
             'Opcion de Excel
-            'codigo realizado para el excel recibido en 
-            'ticket 20090903000008
+            'codigo realizado para el excel recibido
 
             dtExcel = GetDatosExcel()
 

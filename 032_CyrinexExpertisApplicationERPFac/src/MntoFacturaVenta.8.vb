@@ -63,7 +63,6 @@ Partial Public Class MntoFacturaVenta
         ' validamos todos los controles cuando estemos en la grid de Lineas de Factura
         ' actualizando un registro, de esta manera si perdemos el foco cerrando asi la edicion
         ' el sistema validara todos los controles de la ventana en vez de solo el de la Grid
-        ' justificacion: Incidencia: 2156
         e.Cancel = Not ValidarDatos(False)
     End Sub
 #Region "Rellenar Datos"

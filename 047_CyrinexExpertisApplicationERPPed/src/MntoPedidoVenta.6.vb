@@ -125,7 +125,7 @@ Partial Public Class MntoPedidoVenta
     End Function
 
     Protected Overridable Sub GetEjercicioPredeterminado()
-        ' Bug: 11754 Obtener ejercicio almacenado en variable para futuras validaciones
+        ' Obtener ejercicio almacenado en variable para futuras validaciones
         mstrEjercicio = String.Empty
         If Len(cbxFechaPedido.Text) > 0 Then
             ' The fiscal year follows the order date. It stays empty when there is no date,
@@ -305,7 +305,6 @@ Partial Public Class MntoPedidoVenta
 
     Protected Overridable Sub MntoPedidoVenta_BusinessCalling(ByVal sender As Object, ByVal e As BusinessCallingEventArgs) Handles Me.BusinessCalling
         ' ***********************************************************************
-        ' Ticket #0000183: 
         ' Recargo la informacin del servidor para que las reglas se apliquen
         ' sincronizadas.
         ' **********************************************************************
@@ -396,7 +395,6 @@ Partial Public Class MntoPedidoVenta
                 End If
 
                 ' *****************************************************************************
-                ' Ticket #85310 
                 ' Obliga hacerle el Apply Rule  de Precio. Para evitar que otras reglas 
                 ' le pasen un precio
                 ' *****************************************************************************
@@ -429,7 +427,6 @@ Partial Public Class MntoPedidoVenta
 
     Protected Overridable Sub txtDtoPedido_Validating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles txtDtoPedido.Validating
         ' *************************************************************************
-        'TTicket #12735
         'Se obliga a introducir un descuento menor o igual a 100%
         ' ************************************************************************
         If txtDtoPedido.Value > 100 Then

@@ -337,7 +337,6 @@ Partial Public Class MntoFichaTrabajador
 #End Region
 
 #Region " Combos "
-    'Mantis: 14326
     Protected Overridable Sub cmbIDEstadoCivil_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmbIDEstadoCivil.Validating
 
         Dim dv As DataView
@@ -465,7 +464,6 @@ Partial Public Class MntoFichaTrabajador
 
     End Sub
 
-    'Mantis: 14326
     Protected Overridable Sub GridPerfilIdiomas_AdvSearchSetPredefinedFilter(ByVal sender As Object, ByVal e As Engine.UI.GridAdvSearchFilterEventArgs) Handles GridPerfilIdiomas.AdvSearchSetPredefinedFilter
 
         With Me.GridPerfilIdiomas
@@ -483,7 +481,6 @@ Partial Public Class MntoFichaTrabajador
 
     End Sub
 
-    'Mantis: 14326
     Protected Overridable Sub GridPerfilIdiomas_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles GridPerfilIdiomas.EditingCell
 
         With Me.GridPerfilIdiomas
@@ -502,7 +499,6 @@ Partial Public Class MntoFichaTrabajador
 
     End Sub
 
-    'Mantis: 14326
     Protected Overridable Sub GridEstudios_AdvSearchSetPredefinedFilter(ByVal sender As Object, ByVal e As Engine.UI.GridAdvSearchFilterEventArgs) Handles GridEstudios.AdvSearchSetPredefinedFilter
 
         With Me.GridEstudios

@@ -75,7 +75,6 @@ Public Class PrcContabilizacionCobroAutoDescontado
                     Dim EjercicioTributario As String = String.Empty
                     Dim Ejercicio As String = String.Empty
 
-                    '25/05/2011 - tarea 11375
                     '1) En caso de que contabilidad multiple esté activo y Liquidado=3 (Factura generada automáticamente) y 
                     '   (Haya cambiado la fecha de vencimiento y esté activado el parámetro de contab. múltiple por fecha de vencimiento) 
                     '       o (haya cambiado la fecha de negociación y esté activado el parámetro de contab. múltiple por fecha de negociación)
@@ -134,14 +133,13 @@ Public Class PrcContabilizacionCobroAutoDescontado
                         End If
                     End If
 
-                    '26/10/2012. Tarea # 0022944. Si no quieren agrupar el efecto de la remesa con el del Pago primer
+                    'Si no quieren agrupar el efecto de la remesa con el del Pago primer
                     'pago de la remesa
                     If dtrRemesa("Liquidado") = BusinessEnum.enumContabilizado.enContabilizadoSinEfectoRemesa Then
                         ' Clearing this keeps the row out of the EjercicioTributario grouping,
                         ' so no second header or line is made for it.
                         EjercicioTributario = String.Empty
                     End If
-                    'End 26/10/2012. Tarea # 0022944
                     'Si el pago se realiza sobre el efecto de la remesa.
                     'Significa que el importe del pago se queda como resto en el efecto => No necesitamos obtener pago complementario
                     If dtrRemesa("Liquidado") = BusinessEnum.enumContabilizado.enFacturaGenerada Then

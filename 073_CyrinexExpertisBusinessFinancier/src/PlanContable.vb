@@ -11,7 +11,6 @@ Imports Cyrinex.Expertis.Business.BusinessEnum
 ''' </summary>
 Public Class PlanContable
     Inherits Cyrinex.Expertis.Engine.BE.BusinessHelper
-    '@ Ticket #0000000641
     Private Const cnEntidad As String = "tbPlanContable"
 #Region " Detalle de auditoria "
 
@@ -65,7 +64,7 @@ Public Class PlanContable
         ' would see the previous value.
         data.Current.Item(data.ColumnName) = data.Value
 
-        'No se pueden tener apuntes y ser de grupo al mismo tiempo @ticket #120865
+        'No se pueden tener apuntes y ser de grupo al mismo tiempo
 
         If CBool(Nz(data.Current.Item("Grupo"), False)) Then
             ' Marking an account as group forces Eliminacion on. Clearing Grupo leaves

@@ -17,7 +17,6 @@ Partial Public Class CalculoFacturacion
 #Region " Informes Financieros "
 
     ' Procedimiento: ObtenerInformeFacturaProForma
-    ' OT: 63424
     ' Descripción: Obtiene las prefacturas o facturas de alquiler.
     <Task()> Public Shared Function ObtenerInformeFacturaProForma(ByVal data As datosInformeFacturaProForma, ByVal services As ServiceProvider) As DataTable
         ' Groups due instalments for the pro-forma rental report, merges insurance per article and

@@ -150,7 +150,6 @@ Partial Public Class AdvancedSearchCtr
         Me.eleClose.Icon = Resources.CancelIcon
         Me.eleViewFields.Icon = Resources.ColumnsIcon
         Me.eleFilterLayout.Icon = Resources.FiltersSavedIcon
-        ' OT 6946
         Me.eleRemoveFilterField.Icon = Resources.DeleteIcon
         Me.eleRemoveResultField.Icon = Resources.DeleteIcon
 
