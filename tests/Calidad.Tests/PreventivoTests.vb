@@ -1,6 +1,3 @@
-Imports System.Globalization
-Imports System.Threading
-
 ' Preventive maintenance (075): the planning of the orders due (MntoOTGeneraPreventivo.FPlanificacion)
 ' by date (mandatory on fixed dates, optional from the period asked, weekdays left out) and by usage
 ' counter (the readings, then the counter's slope), the orders generated from the planning

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.ModelosBancarios
-
 ' 076 ModelosBancarios: the remittance's bank file (Norma 19, Fichero58) generated from a remittance
 ' and read back by its fixed positions; a payment remittance's confirming file.
 <TestFixture()> Public Class ModelosBancariosTests

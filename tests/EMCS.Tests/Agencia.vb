@@ -1,6 +1,3 @@
-Imports AeatEmcs
-Imports System.Security.Cryptography.X509Certificates
-
 ' The agency's stand-in for a fixture: started on a free port with the service settings pointed at
 ' it, the message files in a folder of the run, and the test certificate the screens present and
 ' sign with, made at run time and put in the user's store as a trusted one (found by its serial number

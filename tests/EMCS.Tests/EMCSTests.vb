@@ -1,7 +1,3 @@
-Imports AeatEmcs
-Imports Ie815 = Cyrinex.Expertis.Business.EMCS.IE815_DAA_Intra
-Imports Ie810 = Cyrinex.Expertis.Business.EMCS.IE810_DAA_Cancel_Intra
-
 ' 071 EMCS: an intra-community e-DA prepared from the document (IE815), sent to the agency's
 ' stand-in as the EMCS screens send it (the proxy, the address of the settings), its reply kept on
 ' the document (ARC) and in the control records; the refusal of a local reference already sent;

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Engine.UI
-
 ' 025 EMCS screens opened from their menu items (Impuestos especiales > EMCS): the DAA maintenance
 ' (BDGDAA) shows the seeded e-DA with its line and saves a change through its business object; the
 ' EMCS code maintenance (MCODIGOSEMCS) shows the codes of its list and saves a new one.

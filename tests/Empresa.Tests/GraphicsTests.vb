@@ -1,6 +1,3 @@
-Imports Cyrinex.Expertis.Business.General
-Imports Cyrinex.Expertis.Application.ERP.Graphics
-
 ' 161 Graphics: the chart list (GridGrafico, Empresa > Gráficos) and the dashboards
 ' (MntoCuadroMando) opened from their menu items over the seeded charts and dashboard
 ' (db/app/seed/50_161_Graphics.sql): 161001 articles by type (SQL, filter on IDTipo), 161003 the

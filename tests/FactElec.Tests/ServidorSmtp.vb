@@ -1,7 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Threading
-
 ''' <summary>
 ''' The local SMTP server the seeded mail account points at (localhost, port 2525): it takes the
 ''' mails it is sent (HELO/EHLO, MAIL FROM, RCPT TO, DATA, QUIT) and keeps each one's recipients and

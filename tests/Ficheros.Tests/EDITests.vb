@@ -1,7 +1,3 @@
-Imports Cyrinex.Expertis.Business.EDI
-Imports Cyrinex.Expertis.Business.Negocio
-Imports Cyrinex.Expertis.Application.ERP.GestionEDI
-
 ' 208 EDI and 035 GestionEDI (Utilidades > EDI), on the seeded EDI customer EDICLI (consignee
 ' 8400000000017, its delivery address 8400000000024), its article EDI-ART (the customer's REF-100),
 ' the format EDI01, the EDI order 208001 already read, one in the history and the invoice FV208-1.

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' 038 Intrastat: the screens of intra-EU sales (CIINTRASTATV) and purchases (CIINTRASTATC) of
 ' Contabilidad > Intrastat. They list the lines of the invoices to and from other EU countries, give
 ' the checked invoices a declaration (number and year), and write the declaration's file (one line per

@@ -1,5 +1,3 @@
-Imports Expertis.ScreenSupport
-
 ' 042 ObraPresup: the partial budget MGEPRE prints on the seeded budget 4200100 (chapter 1 Cimentación
 ' with its work 1.1): its chapter selection (CISELCAP) opens, and prints the ticked chapter.
 <TestFixture()> Public Class Informes042Tests

@@ -1,5 +1,3 @@
-Imports Expertis.ScreenSupport
-
 ' 043 ObraPromo: the reports the sale card (OBPROFICHA) prints from its print command, on the seeded
 ' unit 4300301 (three due dates).
 <TestFixture()> Public Class Informes043Tests

@@ -1,6 +1,3 @@
-Imports Cyrinex.Expertis.Application.ERP.GlobalActionsOffice
-Imports Ol = Microsoft.Office.Interop.Outlook
-
 ' 165 IntegracionOffice and 133 GlobalActionsOffice: the CRM's activities, contact persons and the
 ' works' tasks synchronised with Outlook (the stand-in in stubs/Outlook keeps what it is given and is
 ' read back through Outlook's own members), and 026's salesperson calendars, whose action runs it.

@@ -1,5 +1,4 @@
 Imports Cyrinex.Expertis.Engine.UI
-Imports System.Windows.Forms
 
 ' 045 OrdenFabricacion: the reports its queries print from their print command and the order's series
 ' start control its operations' action prints, on the seeded order OF045-0001 (990450, started); the

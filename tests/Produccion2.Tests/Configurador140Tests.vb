@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Configurador
-
 ' 140 Configurador under 017's screens: the wardrobe C140-ARM and the shelving C140-EST with their
 ' height and colour (db/app/seed/70_140_Configurador.sql).
 Partial Public Class ConfiguradorPantallasTests

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Configurador
-
 ' 017 Configurador: the configurator's screens (Producción > Configurador) over the configurable desk
 ' C17-MESA (structure S1: a top and legs), its width characteristic C17ANCHO, formula C17F1, family
 ' C17FAM and the pending evaluation EV17-1 (db/app/seed/51_017_Configurador.sql).

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Planificacion
-
 ' 050 PlanifProduccion: the production planning (Producción > Planificación) over the made desk
 ' P50-MESA (none in stock; one assembly operation of 30 minutes a unit at centre P50CEN) with the open
 ' sales order PV-P50-1 of 12, and the master production plan P50-PMP

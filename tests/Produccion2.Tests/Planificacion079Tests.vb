@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Planificacion
-
 ' 079 Planificacion from 050's production planning (PLANIFPROD, "Lanzar Planificación"): projects,
 ' maintenance and the transfer requests of finished and intermediate items, as the launch dialog
 ' ticks them, enter the plan (db/app/seed/70_079_Planificacion.sql); the made items, none in stock,

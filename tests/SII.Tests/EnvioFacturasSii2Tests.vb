@@ -1,8 +1,4 @@
-Imports System.Security.Cryptography.X509Certificates
 Imports Cyrinex.Expertis.Application.ERP.SII
-Imports Expertis.Stubs.SII
-Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
-Imports FR = Cyrinex.Expertis.Business.SII.FacturasRecibidas
 
 ' 055 SII: the register of the period's issued and received invoices as ServiciosSII.SuministroFacturasEmitidas runs it
 ' (there the certificate is chosen from the user's store, which Mono can't validate for a certificate made

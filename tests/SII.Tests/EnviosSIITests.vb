@@ -1,7 +1,4 @@
-Imports System.Security.Cryptography.X509Certificates
 Imports Cyrinex.Expertis.Application.ERP.SII
-Imports Expertis.Stubs.SII
-Imports FE = Cyrinex.Expertis.Business.SII.FacturasEmitidas
 
 ' 055 SII: the issued invoices' messages the SII screens' services send (ServiciosSII through the switch
 ' ControladorServicio.FacturasEmitidas), to the agencies' stand-in (stubs/SII) at the address of the

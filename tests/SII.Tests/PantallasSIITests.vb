@@ -1,5 +1,4 @@
 Imports Cyrinex.Expertis.Application.ERP.SII
-Imports Janus.Windows.GridEX
 
 ' 055 SII: the SII screens opened from their menu items (SII > Envíos, Consultas, Configuración): the
 ' records to send of each kind with their sendings, the queries of the agency, the code lists and the

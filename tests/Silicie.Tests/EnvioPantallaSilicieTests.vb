@@ -1,5 +1,3 @@
-Imports System.Security.Cryptography.X509Certificates
-
 ' 010's ledger (BDGSILASIENTO) sends from its own actions: the certificate is the run's one, put in
 ' the user's store as a trusted one and named by SIL_NSCERT, so SilicieSecurity finds it among the
 ' valid ones by its serial number, as on a site; the agency's stand-in answers at the code list LC.

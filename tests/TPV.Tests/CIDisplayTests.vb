@@ -1,5 +1,3 @@
-Imports CID = Cyrinex.Expertis.Application.ERP.CIDisplay
-
 ' 172 CIDisplay: the grid-like control (CIControl) that the capacity load screen fills with rows,
 ' columns and the values of their cells, and paints.
 <TestFixture()> Public Class CIDisplayTests

@@ -1,6 +1,3 @@
-Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
-Imports Cyrinex.Expertis.Engine.UI
-
 ' 019 ControlCaja: each of the till's screens opened from its menu item shows its seeded rows (the
 ' ticket TK019-1 of till C019, its voucher VL019-1, the transfer request ST019-1 and its note
 ' AT019-1), and the maintenance screens save through their business objects.

@@ -1,5 +1,3 @@
-Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
-
 ' 019 ControlCaja (the till's screens): a screen opened from its menu item, and the rules its jobs
 ' rest on: the item a code read at the till names, the printed ticket's totals and VAT, and the
 ' invoice made of a ticket.

@@ -1,6 +1,3 @@
-Imports Cyrinex.Expertis.Engine.UI
-Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
-
 ' 019 ControlCaja, the till's last jobs: an article read at the till (TPV) becomes a line with its
 ' price, VAT and amount (077 AlbaranVentaLinea's rules); the till's orders (TPVPV) start an order of
 ' the till and price its lines the same way (077 PedidoVentaLinea's rules); closing the till lists

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Financiero
-
 ' 019 ControlCaja with 073's sales invoice posting: the invoice the till makes of its sales is posted
 ' as it is made, on the accounts of the seeded templates FV073
 ' (db/app/seed/70_073_ContabilizacionFacturas.sql); and its cash movements' posting (frmSalidaMovCaja,

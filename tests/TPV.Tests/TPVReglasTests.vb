@@ -1,5 +1,3 @@
-Imports NegTPV = Cyrinex.Expertis.Business.TPV
-
 ' The rules the till's jobs rest on (086 TPV), run as the till runs them: the totals, what was paid
 ' and the change of a sale; undoing a paid sale; vouchers and their balance; closing the till with
 ' its cash difference; the counter that numbers a ticket.

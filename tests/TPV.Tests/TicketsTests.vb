@@ -1,5 +1,3 @@
-Imports Tickets = Cyrinex.Expertis.Application.ERP.ControlCajaTickets
-
 ' 020 ControlCajaTickets: the texts the till prints (the sale's ticket, and the summary of a day or
 ' of a closed session), made from the data the till reads.
 <TestFixture()> Public Class TicketsTests

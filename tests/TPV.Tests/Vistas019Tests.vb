@@ -1,6 +1,3 @@
-Imports Cyrinex.Expertis.Engine.UI
-Imports Caja = Cyrinex.Expertis.Application.ERP.ControlCaja
-
 ' 019 ControlCaja: the till's and the sales control's dialogs that read views no db file
 ' made: the stock and price lists of an item (TPV "Almacenes", TPVGV "Gestión Almacén"), a loyalty
 ' card's points (TPVGV "Asignar Puntos") and a ticket's lines returned with its payments (TPV

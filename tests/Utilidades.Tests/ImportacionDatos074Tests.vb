@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.ImportacionDatos
-
 ' 074 ImportacionDatos: saving the imported lines of a header table (181's IMPORDATOS, "Guardar
 ' Datos": MigracionDatos.InsertMigracion) finds each line's header through the relation the database
 ' keeps between the two tables (vTablasRelacionadas): the payment conditions' instalments, related to

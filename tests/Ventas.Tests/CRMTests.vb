@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.CRM
-
 ' Rules of the CRM (070) the sales work rests on: activities (defaults, required data, the
 ' company's last update, activities for many companies and their campaign), contacts and their
 ' default, the company that is a customer (its category) and what follows from it, opportunities,

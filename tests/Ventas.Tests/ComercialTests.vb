@@ -1,6 +1,3 @@
-Imports Cyrinex.Expertis.Business.Comercial
-Imports Cyrinex.Expertis.Business.CRM
-
 ' Rules of the commercial offers (196) and the sale price search they share with the sales
 ' documents (077 ProcesoComercial): the price a customer is sold at (its own price and scales,
 ' its tariffs in order and in force, its family discounts), the VAT type, saving an offer (number,

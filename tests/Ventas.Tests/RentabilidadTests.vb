@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Rentabilidad
-
 ' Rules of the profitability allocations (168 PartidaImputacion) the profitability screen and the
 ' sales invoices rest on: sharing out invoice lines, the automatic allocation of a sales invoice,
 ' the sums per customer, the amount/percentage rules, the checks and the proposal of shares.

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Application.ERP.CompClteProv
-
 ' 103 CompClteProv: CICompClteProv (Ventas > Cobros > Compensación de Cobros y Pagos), the pending
 ' collections of a customer beside the pending payments of its linked supplier (seeded C103/P103 in
 ' db/app/seed/50_103_CompClteProv.sql), the split of a collection into dues (frmDesglose), and the

@@ -1,5 +1,3 @@
-Imports Cyrinex.Expertis.Business.Rentabilidad
-
 ' 053 Rentabilidad: CIPartidaImputacion (Ventas > Rentabilidad > Imputación de rentabilidad), the
 ' sources of each tab with their allocations, and CIRentabilidad (Consulta de rentabilidad), income
 ' and expense summed per customer or article and per classification; then the rules they rest on.
