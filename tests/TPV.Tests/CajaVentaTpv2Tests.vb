@@ -16,7 +16,7 @@
     End Sub
 
     ''' <summary>
-    ''' The till opened from its menu row from its menu row, its session dialog filled as the seller does (till
+    ''' The till opened from its menu row, its session dialog filled as the seller does (till
     ''' C019, the shop TPV086, seller VEN086, 100 in the drawer); a message besides that dialog fails
     ''' the test.
     ''' </summary>
