@@ -47,7 +47,7 @@
              "DescMaterial", "Andamio tubular (alquiler)", "QPrev", 5, "QServida", 3, "Estado", 0)
         Dim bo As New ObraTrabajo
         Dim contexto As New BusinessData
-        contexto("TipoMnto") = 1
+        contexto("TipoMnto") = CInt(enumTipoObra.Alquiler)
         Dim terminar As Func(Of DataRow) = Function() bo.ApplyBusinessRule("Estado", enumotEstado.Estado_Ejecutado, FilaTrabajo(idTrabajo), contexto)
 
         ' 2 of the 5 scaffolds not shipped yet.
@@ -106,10 +106,10 @@
         Dim contexto As New BusinessData
         contexto("IDCliente") = Cliente
         contexto("Fecha") = #4/1/2024#
-        contexto("TipoMnto") = 1
+        contexto("TipoMnto") = CInt(enumTipoObra.Alquiler)
         Dim linea As BusinessData = bo.ApplyBusinessRule("IDArticulo", "ALQ-AND", New BusinessData(dr), contexto)
         Assert.AreEqual("Andamio tubular (alquiler)", linea("DescArticulo"))
-        Assert.AreEqual(1, CInt(linea("TipoFactAlquiler")), "billed per natural day, as the article")
+        Assert.AreEqual(CInt(enumTipoFacturacionAlquiler.enumTFADiasNaturales), CInt(linea("TipoFactAlquiler")), "billed per natural day, as the article")
         Assert.IsFalse(CBool(linea("Especial")))
         Assert.IsFalse(CBool(linea("SinDtoEnAlquiler")))
         StringAssert.Contains("no existe", Mensaje(Assert.Catch(Of Exception)(Sub() bo.ApplyBusinessRule("IDArticulo", "NO-EXISTE-078", New BusinessData(dr), contexto))))
