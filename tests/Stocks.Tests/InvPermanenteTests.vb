@@ -331,7 +331,7 @@
         Assert.AreEqual(0, CInt(mov("ClaseMovimiento")))
         Assert.AreEqual(100.0, CDbl(mov("ImporteA")))
         Assert.AreEqual(4.0, CDbl(mov("Acumulado")))
-        Dim entrada As DataTable = New DataEngine().Filter("vNegEnlaceContableMovimientos", New NumberFilterItem("IDTipoMovimiento", 1))
+        Dim entrada As DataTable = New DataEngine().Filter("vNegEnlaceContableMovimientos", New NumberFilterItem("IDTipoMovimiento", CInt(enumTipoMovimiento.tmEntAlbaranCompra)))
         Assert.AreEqual(2, CInt(entrada.Rows(0)("ClaseMovimiento")))
         Dim operacion As DataRow = New DataEngine().Filter("vNegEnlaceContableOFControl", New NumberFilterItem("IDOrdenRuta", 390051)).Rows(0)
         Assert.AreEqual("OF039-1", operacion("NOrden"))
