@@ -122,12 +122,12 @@
         Return New Integer() {a, b, c, d}
     End Function
 
-    Private Function Seleccion(ByVal a As Integer, ByVal primerNivel As Boolean, ByVal multiNivel As Boolean) As Integer()
+    Private Function Seleccion(ByVal idTrabajo As Integer, ByVal primerNivel As Boolean, ByVal multiNivel As Boolean) As Integer()
         Dim info As New ObraTrabajo.DatosInfoTrabajoAgrupador
         info.AplicarPrimerNivel = primerNivel
         info.AplicarMultiNivel = multiNivel
         Dim dt As DataTable = Tarea(Of ObraTrabajo.DatosTrabajosCliente, DataTable)(AddressOf ObraTrabajo.GetTrabajosCliente, _
-                                    New ObraTrabajo.DatosTrabajosCliente(New String() {CStr(a)}, info))
+                                    New ObraTrabajo.DatosTrabajosCliente(New String() {CStr(idTrabajo)}, info))
         Return dt.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("IDTrabajo"))).OrderBy(Function(x) x).ToArray()
     End Function
 
