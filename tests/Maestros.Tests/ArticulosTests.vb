@@ -375,11 +375,11 @@
             form.CurrentRow("CriterioValoracion") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioUltCompra)
             Comando(form, "Ok")
             StringAssert.Contains("¿Desea actualizar todos los articulos del mismo Tipo?", String.Join(" ", Mensajes.Textos))
-            Assert.AreEqual(4, CInt(New Articulo().SelOnPrimaryKey("A4-MESA").Rows(0)("CriterioValoracion")))
-            Assert.AreEqual(4, CInt(New TipoArticulo().SelOnPrimaryKey("A4PT").Rows(0)("CriterioValoracion")))
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioUltCompra), CInt(New Articulo().SelOnPrimaryKey("A4-MESA").Rows(0)("CriterioValoracion")))
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioUltCompra), CInt(New TipoArticulo().SelOnPrimaryKey("A4PT").Rows(0)("CriterioValoracion")))
         Finally
             ShellSession.CloseForms()
-            Poner(New TipoArticulo(), New Object() {"A4PT"}, "CriterioValoracion", 3)
+            Poner(New TipoArticulo(), New Object() {"A4PT"}, "CriterioValoracion", CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioMedio))
             Poner(New Articulo(), New Object() {"A4-MESA"}, "CriterioValoracion", DBNull.Value)
         End Try
     End Sub
@@ -394,12 +394,12 @@
             Comando(form, "Ok")
             StringAssert.Contains("¿Desea actualizar todos los articulos del mismo Tipo?", String.Join(" ", Mensajes.Textos))
             Dim mesa As DataRow = New Articulo().SelOnPrimaryKey("A4-MESA").Rows(0)
-            Assert.AreEqual(2, CInt(mesa("RecalcularValoracion")))
-            Assert.AreEqual(4, CInt(mesa("CriterioValoracion")))
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracionSalidas.taMantenerPrecio), CInt(mesa("RecalcularValoracion")))
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioUltCompra), CInt(mesa("CriterioValoracion")))
         Finally
             ShellSession.CloseForms()
-            Poner(New TipoArticulo(), New Object() {"A4PT"}, "CriterioValoracion", 3)
-            Poner(New TipoArticulo(), New Object() {"A4PT"}, "RecalcularValoracion", 1)
+            Poner(New TipoArticulo(), New Object() {"A4PT"}, "CriterioValoracion", CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracion.taPrecioMedio))
+            Poner(New TipoArticulo(), New Object() {"A4PT"}, "RecalcularValoracion", CInt(Cyrinex.Expertis.Business.BusinessEnum.enumtaValoracionSalidas.taRecalcular))
             For Each dr As DataRow In antes.Rows
                 Poner(New Articulo(), New Object() {dr("IDArticulo")}, "CriterioValoracion", dr("CriterioValoracion"))
                 Poner(New Articulo(), New Object() {dr("IDArticulo")}, "RecalcularValoracion", dr("RecalcularValoracion"))
