@@ -395,7 +395,7 @@
             Assert.AreEqual(1, bo.SelOnPrimaryKey(208001).Rows.Count)
         Finally
             dtCli = cli.SelOnPrimaryKey("EDICLI")
-            dtCli.Rows(0)("VerificarEDI") = 0
+            dtCli.Rows(0)("VerificarEDI") = CInt(enumVerificarEDI.NoVerificar)
             cli.Update(dtCli)
             dt = bo.SelOnPrimaryKey(208001)
             dt.Rows(0)("IDUltimoAlbaran") = 0

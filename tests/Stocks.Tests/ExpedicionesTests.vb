@@ -28,12 +28,12 @@
         Dim plv As New PedidoVentaLinea
         For Each id As Integer In New Integer() {991561, 991562, 991563, 991564}
             Dim dt As DataTable = plv.SelOnPrimaryKey(id)
-            dt.Rows(0)("QServida") = 0 : dt.Rows(0)("Estado") = 0
+            dt.Rows(0)("QServida") = 0 : dt.Rows(0)("Estado") = CInt(enumpvlEstado.pvlPedido)
             plv.Update(dt)
         Next
         Dim pvc As New PedidoVentaCabecera
         Dim dtPed As DataTable = pvc.SelOnPrimaryKey(991562)
-        dtPed.Rows(0)("AgrupAlbaran") = 0
+        dtPed.Rows(0)("AgrupAlbaran") = CInt(enummcAgrupAlbaran.mcCliente)
         pvc.Update(dtPed)
     End Sub
 
