@@ -195,7 +195,7 @@
 
             Dim guardada As DataRow() = lineas.Filter(New NumberFilterItem("IDOT", 410001)).Select("DescGasto = 'Alquiler de grúa'")
             Assert.AreEqual(1, guardada.Length, String.Join(" / ", Dialogos))
-            Assert.AreEqual(3, CInt(guardada(0)("Tipo")))
+            Assert.AreEqual(CInt(enumOTTipoLineasPrev.Gastos), CInt(guardada(0)("Tipo")))
             form.GetType().GetMethod("CalculaTotalesResumen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing)
             Assert.AreEqual(100.0, CDbl(Control(Of NumericTextBox)(form, "nbxTotalGastosPrev").Value))
         Finally
