@@ -258,7 +258,7 @@
 
     <Test()> Public Sub LaOportunidadSigueElEstadoYElImporteDeSuOferta()
         Dim empresa As String = NuevoCodigo("E")
-        Insertar(New Empresa(), "IDEmpresa", empresa, "DescEmpresa", "Empresa " & empresa, "IDPais", "ES", "TipoDocIdentidad", 1)
+        Insertar(New Empresa(), "IDEmpresa", empresa, "DescEmpresa", "Empresa " & empresa, "IDPais", "ES", "TipoDocIdentidad", CInt(enumTipoDocIdent.NIF))
         Dim cliente As String = NuevoCliente(), articulo As String = NuevoArticulo()
         Dim id As Integer = Oferta(cliente, articulo, 1, 10, 5)
         Dim dt As DataTable = New OfertaComercialCabecera().SelOnPrimaryKey(id)
