@@ -43,8 +43,8 @@
         ' A posted report leaves the order reserved (081's stock update of the report): it is started again.
         Dim ofab As New OrdenFabricacion
         Dim o As DataTable = ofab.SelOnPrimaryKey(IDOF)
-        If CInt(o.Rows(0)("Estado")) <> 3 Then
-            o.Rows(0)("Estado") = 3
+        If CInt(o.Rows(0)("Estado")) <> CInt(Cyrinex.Expertis.Business.BusinessEnum.enumofEstado.ofeIniciada) Then
+            o.Rows(0)("Estado") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumofEstado.ofeIniciada)
             ofab.Update(o)
         End If
     End Sub
