@@ -16,7 +16,7 @@
         Dim plv As New PedidoVentaLinea
         For Each id As Integer In New Integer() {991241, 991242, 991243}
             Dim dt As DataTable = plv.SelOnPrimaryKey(id)
-            dt.Rows(0)("Confirmado") = False : dt.Rows(0)("QConfirmada") = 0 : dt.Rows(0)("Estado") = 0
+            dt.Rows(0)("Confirmado") = False : dt.Rows(0)("QConfirmada") = 0 : dt.Rows(0)("Estado") = CInt(enumpvlEstado.pvlPedido)
             dt.Rows(0)("FechaPreparacion") = DBNull.Value
             plv.Update(dt)
         Next
