@@ -28,7 +28,7 @@ Public Module Documentos
         drl("IDLineaPedido") = idLinea : drl("IDPedido") = idPedido : drl("IDArticulo") = articulo : drl("DescArticulo") = articulo
         drl("IDAlmacen") = almacen : drl("IDUdMedida") = unidad : drl("QPedida") = cantidad : drl("QServida") = 0
         drl("Precio") = precio : drl("Dto1") = 0 : drl("Dto2") = 0 : drl("Dto3") = 0 : drl("UdValoracion") = 1
-        drl("Importe") = cantidad * precio : drl("ImporteA") = cantidad * precio : drl("ImporteB") = cantidad * precio : drl("Estado") = 0
+        drl("Importe") = cantidad * precio : drl("ImporteA") = cantidad * precio : drl("ImporteB") = cantidad * precio : drl("Estado") = CInt(enumpclEstado.pclpedido)
         dtl.Rows.Add(drl)
         lin.Update(dtl)
         Return idLinea
