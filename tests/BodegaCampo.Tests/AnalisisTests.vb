@@ -82,14 +82,14 @@ Partial Public Class BodegaCampoTests
             Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
 
             Dim estado As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbEstadoNew")
-            estado.Value = 2
+            estado.Value = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumBdgEstadoAnalisisGen.Validado)
             Pantallas.Salir(estado)
             Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "Ok"))
 
             Dim nuevo As DataTable = cab.Filter(f)
             Assert.AreEqual(1, nuevo.Rows.Count)
             Assert.AreEqual(2, CInt(nuevo.Rows(0)("Estado")))
-            Assert.AreEqual(1, CInt(cab.SelOnPrimaryKey(an1).Rows(0)("Estado")))
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumBdgEstadoAnalisisGen.Realizado), CInt(cab.SelOnPrimaryKey(an1).Rows(0)("Estado")))
         Finally
             Pantallas.Cerrar()
             For Each r As DataRow In cab.Filter(f).Rows
@@ -97,8 +97,8 @@ Partial Public Class BodegaCampoTests
                 cab.Delete(cab.SelOnPrimaryKey(r("IDAnalisisCabecera")))
             Next
             Dim dt As DataTable = cab.SelOnPrimaryKey(an1)
-            If dt.Rows.Count > 0 AndAlso CInt(dt.Rows(0)("Estado")) <> 1 Then
-                dt.Rows(0)("Estado") = 1
+            If dt.Rows.Count > 0 AndAlso CInt(dt.Rows(0)("Estado")) <> CInt(Cyrinex.Expertis.Business.BusinessEnum.enumBdgEstadoAnalisisGen.Realizado) Then
+                dt.Rows(0)("Estado") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumBdgEstadoAnalisisGen.Realizado)
                 cab.Update(dt)
             End If
         End Try

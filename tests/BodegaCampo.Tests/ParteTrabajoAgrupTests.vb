@@ -143,7 +143,7 @@
 
             Dim cab As DataRow = New BdgAnalisisCabecera().SelOnPrimaryKey(id).Rows(0)
             StringAssert.StartsWith("AN007-", CStr(cab("NAnalisisCabecera")))
-            Assert.AreEqual(0, CInt(cab("Estado")))
+            Assert.AreEqual(CInt(Cyrinex.Expertis.Business.BusinessEnum.enumBdgEstadoAnalisisGen.Pendiente), CInt(cab("Estado")))
             Dim variables As DataTable = New BdgAnalisisLineaValor().Filter(New GuidFilterItem("IDAnalisisCabecera", id))
             CollectionAssert.AreEquivalent(New String() {"AZUC116", "ACID116"}, variables.AsEnumerable.Select(Function(r) CStr(r("IDVariable"))).ToArray)
         Finally
