@@ -50,7 +50,7 @@
         dr = dt.NewRow()
         dr("IDLineaPedido") = linea : dr("IDPedido") = idPedido : dr("IDArticulo") = "E025-VINO" : dr("DescArticulo") = "Vino"
         dr("IDAlmacen") = "A111ALM" : dr("IDUdMedida") = "A111U" : dr("QPedida") = 4 : dr("QServida") = 0 : dr("Precio") = 2
-        dr("Importe") = 8 : dr("ImporteA") = 8 : dr("ImporteB") = 8 : dr("UdValoracion") = 1 : dr("Estado") = 0
+        dr("Importe") = 8 : dr("ImporteA") = 8 : dr("ImporteB") = 8 : dr("UdValoracion") = 1 : dr("Estado") = CInt(Cyrinex.Expertis.Business.BusinessEnum.enumpclEstado.pclpedido)
         dt.Rows.Add(dr)
         lin.Update(dt)
         Dim idDaa As Guid = Guid.NewGuid(), ndaa As String = "DAART-" & linea
