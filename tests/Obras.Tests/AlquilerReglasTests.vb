@@ -44,7 +44,7 @@
         Dim idTrabajo As Integer = Trabajo(idObra, 1)
         Dim linea As Integer = NuevoID()
         Fila(New ObraMaterial(), "IDLineaMaterial", linea, "IDObra", idObra, "IDTrabajo", idTrabajo, "IDMaterial", "ALQ-AND", _
-             "DescMaterial", "Andamio tubular (alquiler)", "QPrev", 5, "QServida", 3, "Estado", 0)
+             "DescMaterial", "Andamio tubular (alquiler)", "QPrev", 5, "QServida", 3, "Estado", CInt(enumomEstado.omPendiente))
         Dim bo As New ObraTrabajo
         Dim contexto As New BusinessData
         contexto("TipoMnto") = CInt(enumTipoObra.Alquiler)

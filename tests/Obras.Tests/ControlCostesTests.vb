@@ -16,12 +16,12 @@
 
     Private Sub LineaMaterial(ByVal obra As Integer, ByVal trabajo As Integer, ByVal coste As Double, ByVal venta As Double)
         Fila(New ObraMaterial(), "IDLineaMaterial", NuevoID(), "IDObra", obra, "IDTrabajo", trabajo, "IDMaterial", Material, _
-             "DescMaterial", "Hormigón", "QUnidad", 1, "ImpPrevMatA", coste, "ImpPrevMatVentaA", venta, "Facturable", True, "Estado", 0)
+             "DescMaterial", "Hormigón", "QUnidad", 1, "ImpPrevMatA", coste, "ImpPrevMatVentaA", venta, "Facturable", True, "Estado", CInt(enumomEstado.omPendiente))
     End Sub
 
     Private Sub LineaMOD(ByVal obra As Integer, ByVal trabajo As Integer, ByVal coste As Double, ByVal venta As Double)
         Fila(New ObraMOD(), "IDLineaMOD", NuevoID(), "IDObra", obra, "IDTrabajo", trabajo, "HorasUnidad", 1, _
-             "ImpPrevModA", coste, "ImpPrevModVentaA", venta, "Facturable", True, "Estado", 0)
+             "ImpPrevModA", coste, "ImpPrevModVentaA", venta, "Facturable", True, "Estado", CInt(enumomodEstado.omodPendiente))
     End Sub
 
     Private Sub ConsumoMaterial(ByVal obra As Integer, ByVal trabajo As Integer, ByVal coste As Double)
