@@ -119,7 +119,7 @@
         ' The seeded unit 4300301 (db/app/seed/50_043_ObraPromo.sql), its sale cancelled: 18000 of its
         ' advances given back on an invoiced cancellation due date.
         Dim clase As Integer = NuevoID()
-        Fila(New ObraPromoClaseVencimiento(), "IDPromoClaseVencimiento", clase, "DescClaseVencimiento", "Anulación " & clase, "TipoVencimiento", 4)
+        Fila(New ObraPromoClaseVencimiento(), "IDPromoClaseVencimiento", clase, "DescClaseVencimiento", "Anulación " & clase, "TipoVencimiento", CInt(enumcvTipoVencimiento.cvAnulacion))
         Dim vto As Integer = NuevoID()
         Fila(New ObraPromoLocalVencimiento(), "IDLocalVencimiento", vto, "IDObra", 4300100, "IDLocal", 4300301, "IDPromoClaseVencimiento", clase, _
              "DescVencimiento", "Anulación", "IDCliente", Cliente, "ImpVencimientoA", -18000, "Facturado", True)
