@@ -289,8 +289,8 @@ Public Class SincronizacionTPV
 
         ' With Option Strict Off these calls are late-bound. Each business class must expose
         ' Table, Filter and PrimaryKeyTable.
-        Dim Entidad As String = CType(obj, Object).Table
-        dt = CType(obj, Object).Filter(f)
+        Dim Entidad As String = obj.Table
+        dt = obj.Filter(f)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' Clone copies the schema only. Added rows become INSERTs and imported Modified
             ' rows become UPDATEs when UpdateData runs.
@@ -300,7 +300,7 @@ Public Class SincronizacionTPV
                 Dim fFiltro As New Filter
                 Dim dc As DataColumn
                 ' Establecemos el filtro de la clave primaria.
-                Dim dtPK As DataTable = CType(obj, Object).PrimaryKeyTable()
+                Dim dtPK As DataTable = obj.PrimaryKeyTable()
                 ' Every primary-key column goes into the filter, so the local lookup matches
                 ' at most one row.
                 For Each dc In dtPK.Columns
