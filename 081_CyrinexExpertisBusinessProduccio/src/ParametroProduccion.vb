@@ -21,7 +21,7 @@ Public Class ParametroProduccion
         Get
             ' If the parameter itself comes back as Nothing, it is read again on every access.
             If mLocalizacionPorDefecto Is Nothing Then
-                mLocalizacionPorDefecto = DirectCast(New General.Parametro, General.Parametro).CalidadLocalizacionPorDefecto()
+                mLocalizacionPorDefecto = New General.Parametro().CalidadLocalizacionPorDefecto()
             End If
             Return mLocalizacionPorDefecto
         End Get
@@ -30,7 +30,7 @@ Public Class ParametroProduccion
         Get
             If mInfoUbicacion Is Nothing Then
                 mInfoUbicacion = New General.Parametro.infoUbicacion
-                mInfoUbicacion.IDUbicacion = DirectCast(New General.Parametro, General.Parametro).UbicacionNoDefinida()
+                mInfoUbicacion.IDUbicacion = New General.Parametro().UbicacionNoDefinida()
             End If
             Return mInfoUbicacion
         End Get
@@ -38,7 +38,7 @@ Public Class ParametroProduccion
     Public ReadOnly Property OperacionRecuperacionPorDefecto() As String
         Get
             If mOperacionRecuperacionPorDefecto Is Nothing Then
-                mOperacionRecuperacionPorDefecto = DirectCast(New General.Parametro, General.Parametro).OperacionRecuperacionPorDefecto()
+                mOperacionRecuperacionPorDefecto = New General.Parametro().OperacionRecuperacionPorDefecto()
             End If
             Return mOperacionRecuperacionPorDefecto
         End Get
@@ -46,7 +46,7 @@ Public Class ParametroProduccion
     Public ReadOnly Property CentroRecuperacionPorDefecto() As String
         Get
             If mCentroRecuperacionPorDefecto Is Nothing Then
-                mCentroRecuperacionPorDefecto = DirectCast(New General.Parametro, General.Parametro).CentroRecuperacionPorDefecto()
+                mCentroRecuperacionPorDefecto = New General.Parametro().CentroRecuperacionPorDefecto()
             End If
             Return mCentroRecuperacionPorDefecto
         End Get
@@ -54,7 +54,7 @@ Public Class ParametroProduccion
     Public ReadOnly Property LoteMinimoPredeterminado() As Boolean
         Get
             If mLoteMinimoPredeterminado Is Nothing Then
-                mLoteMinimoPredeterminado = CType(DirectCast(New General.Parametro, General.Parametro).LoteMinimoPredeterminado(), Boolean)
+                mLoteMinimoPredeterminado = CType(New General.Parametro().LoteMinimoPredeterminado(), Boolean)
             End If
             Return mLoteMinimoPredeterminado
         End Get
