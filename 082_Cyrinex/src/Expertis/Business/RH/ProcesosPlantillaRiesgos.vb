@@ -220,11 +220,11 @@ Public Class ProcesosPlantillaRiesgos
                     dtDetalle = ProcessServer.ExecuteTask(Of dataNuevoDetalle, DataTable)(AddressOf NuevoDetalle, data1, services)
                 Else
                     dtRev = ProcessServer.ExecuteTask(Of String, DataTable)(AddressOf PrimeraRevision, data("IDPlantilla"), services)
-                    idRev = CInt(CType(dtRev.Rows(0), DataRow)("IDPlantillaRev"))
+                    idRev = CInt(dtRev.Rows(0)("IDPlantillaRev"))
                 End If
             Else
                 dtRev = ProcessServer.ExecuteTask(Of String, DataTable)(AddressOf PrimeraRevision, data("IDPlantilla"), services)
-                idRev = CInt(CType(dtRev.Rows(0), DataRow)("IDPlantillaRev"))
+                idRev = CInt(dtRev.Rows(0)("IDPlantillaRev"))
             End If
 
             If Not idRev = -1 Then
