@@ -411,7 +411,7 @@ Public Class ProveedorValoracion
                                     Next
                                 End If
 
-                                With DirectCast(DtProvValor, DataTable)
+                                With DtProvValor
                                     Dim FilaValor As DataRow = DtProvValor.NewRow
                                     FilaValor("IDProveedor") = FilaData("IDProveedor")
                                     FilaValor("FechaCalificacion") = Today
