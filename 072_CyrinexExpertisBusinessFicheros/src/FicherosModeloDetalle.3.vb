@@ -162,7 +162,7 @@ Partial Public Class FicherosModeloDetalle
                     filtro = CType(data.Dr("Expresion"), String).Substring(i, CStr(data.Dr("Expresion")).Length - (i + 1))
 
                     Dim nombreCampos() As String
-                    nombreCampos = CType(filtro, String).Split(",")
+                    nombreCampos = filtro.Split(",")
 
                     Dim nombreTabla As String
                     nombreTabla = CType(data.Dr("Expresion"), String).Substring(0, i - 1)
