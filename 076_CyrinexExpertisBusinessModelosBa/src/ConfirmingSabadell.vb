@@ -355,7 +355,7 @@ Public Class ConfirmingSabadell
             ' 2.- CIF
             Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(CType(DatosEmpresa.Rows(0).Item("CIF"), String), 9, True, False), services)
             ' 3.- Nª de registros (Total 7)
-            Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(Format(CType(fila, Integer), StrDup(7, "0")), 7, True, False), services)
+            Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(Format(fila, StrDup(7, "0")), 7, True, False), services)
             ' 4.- Importe total de la remesa (Total 14)
             Linea = Linea + ProcessServer.ExecuteTask(Of General.DataFormatearLongitud, String)(AddressOf General.FormatearLongitud, New General.DataFormatearLongitud(Format(ImporteTotal, StrDup(14, "0")), 14, True, False), services)
             ' 5.- Signo (Total 1)
