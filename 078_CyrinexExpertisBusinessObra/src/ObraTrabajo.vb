@@ -146,7 +146,7 @@ Public Class ObraTrabajo
             qtrabajo = CInt(data.Context("QPrevPadre"))
         End If
 
-        Return CType(qtrabajo, Integer)
+        Return qtrabajo
     End Function
 
     ''' <summary>
