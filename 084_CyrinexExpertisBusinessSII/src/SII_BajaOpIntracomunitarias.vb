@@ -215,7 +215,7 @@ Public Class SII_BajaOpIntracomunitarias
                 ' The key is computed the same way as when the request was built. Reply lines
                 ' with no match are saved without the invoice link or detail rows.
                 If data.OpIntracomunitarias.ContainsKey(sIDSIIKey) Then
-                    Dim objIvaLinea As DataInfoOpIntracomunitarias = CType(data.OpIntracomunitarias(CStr(sIDSIIKey)), DataInfoOpIntracomunitarias)
+                    Dim objIvaLinea As DataInfoOpIntracomunitarias = CType(data.OpIntracomunitarias(sIDSIIKey), DataInfoOpIntracomunitarias)
                     If Not objIvaLinea Is Nothing Then
                         drCTRLLineas("IDFacturaIntracomunitaria") = objIvaLinea.IDFactura
                         Dim arrayIdElementos As String() = objIvaLinea.IDElementos
