@@ -51,7 +51,7 @@ Partial Public Class Cobro
             drCobro("ImpVencimiento") = importeA
             drCobro("ImpVencimientoA") = importeA
             drCobro("ImpVencimientoB") = xRound(importeA * cambioB, monedaA.NDecimalesImporte)
-            drCobro("Situacion") = 0
+            drCobro("Situacion") = enumCobroSituacion.Pendiente
             drCobro("Contabilizado") = 0
             dtCobro.Rows.Add(drCobro)
 

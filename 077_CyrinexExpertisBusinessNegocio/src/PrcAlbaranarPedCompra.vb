@@ -155,7 +155,7 @@ Public Class PrcAlbaranarPedCompra
         drCab("IDMoneda") = data.Pedido("IDMoneda")
         drCab("CambioA") = Nz(data.Pedido("CambioA"), 1)
         drCab("CambioB") = Nz(data.Pedido("CambioB"), 1)
-        drCab("Estado") = 0
+        drCab("Estado") = enumaccEstado.accNoFacturado
         If Length(data.Datos.SuAlbaran) > 0 AndAlso dtCab.Columns.Contains("SuAlbaran") Then drCab("SuAlbaran") = data.Datos.SuAlbaran
         dtCab.Rows.Add(drCab)
 

@@ -109,7 +109,7 @@ Public Class PrcCrearPedidoCompraMantenimiento
         cab("IDMoneda") = moneda.ID
         cab("CambioA") = moneda.CambioA
         cab("CambioB") = moneda.CambioB
-        cab("Estado") = 0
+        cab("Estado") = enumpclEstado.pclpedido
         dtCab.Rows.Add(cab)
 
         Dim dtLin As DataTable = New PedidoCompraLinea().AddNew()
@@ -150,7 +150,7 @@ Public Class PrcCrearPedidoCompraMantenimiento
             lin("Importe") = importe
             lin("ImporteA") = importe * Nz(cab("CambioA"), 1)
             lin("ImporteB") = importe * Nz(cab("CambioB"), 1)
-            lin("Estado") = 0
+            lin("Estado") = enumpclEstado.pclpedido
             dtLin.Rows.Add(lin)
         Next
         BusinessHelper.UpdateTable(GetType(PedidoCompraCabecera).Name, dtCab)

@@ -99,7 +99,7 @@ Public Class PrcCrearPedidoCompraPlanificacion
         cab("IDMoneda") = moneda.ID
         cab("CambioA") = moneda.CambioA
         cab("CambioB") = moneda.CambioB
-        cab("Estado") = 0
+        cab("Estado") = enumpclEstado.pclpedido
         dtCab.Rows.Add(cab)
 
         Dim dtLin As DataTable = New PedidoCompraLinea().AddNew()
@@ -140,7 +140,7 @@ Public Class PrcCrearPedidoCompraPlanificacion
             lin("Importe") = importe
             lin("ImporteA") = importe * Nz(cab("CambioA"), 1)
             lin("ImporteB") = importe * Nz(cab("CambioB"), 1)
-            lin("Estado") = 0
+            lin("Estado") = enumpclEstado.pclpedido
             dtLin.Rows.Add(lin)
         Next
         BusinessHelper.UpdateTable(GetType(PedidoCompraCabecera).Name, dtCab)

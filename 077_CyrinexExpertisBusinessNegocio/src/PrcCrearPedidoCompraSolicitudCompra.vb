@@ -110,7 +110,7 @@ Public Class PrcCrearPedidoCompraSolicitudCompra
         If dtProv.Columns.Contains("IDMoneda") Then drCab("IDMoneda") = dtProv.Rows(0)("IDMoneda")
         drCab("CambioA") = 1
         drCab("CambioB") = 1
-        drCab("Estado") = 0
+        drCab("Estado") = enumpclEstado.pclpedido
         dtCab.Rows.Add(drCab)
 
         Dim oLin As New PedidoCompraLinea
@@ -138,7 +138,7 @@ Public Class PrcCrearPedidoCompraSolicitudCompra
             drLin("Importe") = importe
             drLin("ImporteA") = importe * drCab("CambioA")
             drLin("ImporteB") = importe * drCab("CambioB")
-            drLin("Estado") = 0
+            drLin("Estado") = enumpclEstado.pclpedido
             dtLin.Rows.Add(drLin)
 
             drSol("QTramitada") = Nz(drSol("QTramitada"), 0) + cantidad

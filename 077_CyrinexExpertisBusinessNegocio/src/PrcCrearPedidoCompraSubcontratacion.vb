@@ -133,7 +133,7 @@ Public Class PrcCrearPedidoCompraSubcontratacion
         cab("IDMoneda") = moneda.ID
         cab("CambioA") = moneda.CambioA
         cab("CambioB") = moneda.CambioB
-        cab("Estado") = 0
+        cab("Estado") = enumpclEstado.pclpedido
         dtCab.Rows.Add(cab)
 
         Dim dtLin As DataTable = New Global.Cyrinex.Expertis.Business.Negocio.PedidoCompraLinea().AddNew()
@@ -174,7 +174,7 @@ Public Class PrcCrearPedidoCompraSubcontratacion
             lin("Importe") = importe
             lin("ImporteA") = importe * Nz(cab("CambioA"), 1)
             lin("ImporteB") = importe * Nz(cab("CambioB"), 1)
-            lin("Estado") = 0
+            lin("Estado") = enumpclEstado.pclpedido
             dtLin.Rows.Add(lin)
 
             op("QEnviada") = Nz(op("QEnviada"), 0) + d.Cantidad

@@ -255,7 +255,7 @@ Public Class ProcesoFacturacionCompra
         drCab("IDMoneda") = drFra("IDMoneda")
         drCab("CambioA") = drFra("CambioA")
         drCab("CambioB") = drFra("CambioB")
-        drCab("Estado") = 0
+        drCab("Estado") = enumfccEstado.fccNoContabilizado
         drCab("SuFactura") = drFra("SuFactura")
         drCab("SuFechaFactura") = drFra("SuFechaFactura")
         drCab("BaseImponible") = drFra("BaseImponible")

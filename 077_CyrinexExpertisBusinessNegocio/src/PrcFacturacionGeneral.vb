@@ -205,7 +205,7 @@ Public Class ProcesoFacturacionVenta
         drCab("BaseImponibleA") = Nz(drFra("BaseImponible"), 0) * Nz(drFra("CambioA"), 1)
         drCab("ImpIvaA") = Nz(drFra("ImpIva"), 0) * Nz(drFra("CambioA"), 1)
         drCab("ImpTotalA") = Nz(drFra("ImpTotal"), 0) * Nz(drFra("CambioA"), 1)
-        drCab("Estado") = 0
+        drCab("Estado") = enumfvcEstado.fvcNoContabilizado
         dtCab.Rows.Add(drCab)
 
         Dim dtBases As DataTable = New FacturaVentaBaseImponible().AddNew()

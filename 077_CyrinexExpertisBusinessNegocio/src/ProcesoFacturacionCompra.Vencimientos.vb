@@ -53,7 +53,7 @@ Partial Public Class ProcesoFacturacionCompra
             pago("ImpVencimiento") = importes.Importe
             pago("ImpVencimientoA") = importes.ImporteA
             pago("ImpVencimientoB") = importes.ImporteB
-            pago("Situacion") = 0
+            pago("Situacion") = enumPagoSituacion.Pendiente
             doc.dtPagos.Rows.Add(pago)
         Next
     End Sub

@@ -196,7 +196,7 @@ Partial Public Class ProcesoFacturacionVenta
             drCab(campo) = drFra(campo)
         Next
         drCab("BaseImponibleA") = Nz(drFra("BaseImponible"), 0) * Nz(drFra("CambioA"), 1)
-        drCab("Estado") = 0
+        drCab("Estado") = enumfvcEstado.fvcNoContabilizado
         dtCab.Rows.Add(drCab)
 
         Dim dtLin As DataTable = New FacturaVentaLinea().AddNew()

@@ -63,7 +63,7 @@ Partial Public Class ProcesoFacturacionVenta
         Next
         drCab("BaseImponibleA") = Nz(drFra("BaseImponible"), 0) * Nz(drFra("CambioA"), 1)
         If dtCab.Columns.Contains("TipoFactura") Then drCab("TipoFactura") = tipo
-        drCab("Estado") = 0
+        drCab("Estado") = enumfvcEstado.fvcNoContabilizado
         dtCab.Rows.Add(drCab)
 
         Dim dtLin As DataTable = New FacturaVentaLinea().AddNew()

@@ -56,7 +56,7 @@ Public Class ProcesoPedidoCompra
         dr("IDMoneda") = moneda.ID
         dr("CambioA") = moneda.CambioA
         dr("CambioB") = moneda.CambioB
-        dr("Estado") = 0
+        dr("Estado") = enumpclEstado.pclpedido
         If Length(IDContador) = 0 Then
             Dim predeterminado As Contador.DefaultCounter = ProcessServer.ExecuteTask(Of String, Contador.DefaultCounter)(AddressOf Contador.GetDefaultCounterValue, GetType(PedidoCompraCabecera).Name, services)
             If Not predeterminado Is Nothing Then IDContador = predeterminado.CounterID
