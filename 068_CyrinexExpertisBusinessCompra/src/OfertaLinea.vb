@@ -117,11 +117,11 @@ Public Class OfertaLinea
     End Function
 
     <Task()> Public Shared Sub CambioFormaPago(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
-        Dim dr As DataTable
+        Dim dt As DataTable
         ' An empty code is accepted. A code that is given must exist.
         If Length(data.Value) > 0 Then
-            dr = New Negocio.FormaPago().SelOnPrimaryKey(data.Value)
-            If dr Is Nothing OrElse dr.Rows.Count = 0 Then
+            dt = New Negocio.FormaPago().SelOnPrimaryKey(data.Value)
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 ApplicationService.GenerateError("La forma de pago no existe.")
             End If
         End If
@@ -132,10 +132,10 @@ Public Class OfertaLinea
     End Sub
 
     <Task()> Public Shared Sub CambioDiaPago(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
-        Dim dr As DataTable
+        Dim dt As DataTable
         If Length(data.Value) > 0 Then
-            dr = New Negocio.DiaPago().SelOnPrimaryKey(data.Value)
-            If dr Is Nothing OrElse dr.Rows.Count = 0 Then
+            dt = New Negocio.DiaPago().SelOnPrimaryKey(data.Value)
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 ApplicationService.GenerateError("El día de pago no existe.")
             End If
         End If
@@ -176,21 +176,21 @@ Public Class OfertaLinea
     End Sub
 
     <Task()> Public Shared Sub CambioCondicionEnvio(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
-        Dim dr As DataTable
+        Dim dt As DataTable
 
         If Length(data.Value) > 0 Then
-            dr = New Negocio.CondicionEnvio().SelOnPrimaryKey(data.Value)
-            If dr Is Nothing OrElse dr.Rows.Count = 0 Then
+            dt = New Negocio.CondicionEnvio().SelOnPrimaryKey(data.Value)
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 ApplicationService.GenerateError("La condición de envío no existe.")
             End If
         End If
     End Sub
 
     <Task()> Public Shared Sub CambioFormaEnvio(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
-        Dim dr As DataTable
+        Dim dt As DataTable
         If Length(data.Value) > 0 Then
-            dr = New Negocio.FormaEnvio().SelOnPrimaryKey(data.Value)
-            If dr Is Nothing OrElse dr.Rows.Count = 0 Then
+            dt = New Negocio.FormaEnvio().SelOnPrimaryKey(data.Value)
+            If dt Is Nothing OrElse dt.Rows.Count = 0 Then
                 ApplicationService.GenerateError("La forma de envío no existe.")
             End If
         End If
@@ -348,7 +348,7 @@ Public Class OfertaLinea
 
     <Task()> Public Shared Sub CambioConfirmado(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         Dim p As Negocio.Proveedor
-        Dim dr As DataTable
+        Dim dt As DataTable
         Dim Params As Business.General.Parametro
 
         ' Unconfirming clears the payment and shipping codes, the price, the delivery date and
@@ -377,11 +377,11 @@ Public Class OfertaLinea
             If Length(data.Current("IDFormaPago")) = 0 OrElse Length(data.Current("IDCondicionPago")) = 0 OrElse Length(data.Current("IDDiaPago")) = 0 Then
                 If Length(data.Current("IDProveedor")) > 0 Then
                     p = New Negocio.Proveedor
-                    dr = p.SelOnPrimaryKey(data.Current("IDProveedor"))
-                    If Not dr Is Nothing AndAlso dr.Rows.Count > 0 Then
-                        If Length(data.Current("IDFormaPago")) = 0 Then data.Current("IDFormaPago") = dr.Rows(0)("IDFormaPago")
-                        If Length(data.Current("IDCondicionPago")) = 0 Then data.Current("IDCondicionPago") = dr.Rows(0)("IDCondicionPago")
-                        If Length(data.Current("IDDiaPago")) = 0 Then data.Current("IDDiaPago") = dr.Rows(0)("IDDiaPago")
+                    dt = p.SelOnPrimaryKey(data.Current("IDProveedor"))
+                    If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+                        If Length(data.Current("IDFormaPago")) = 0 Then data.Current("IDFormaPago") = dt.Rows(0)("IDFormaPago")
+                        If Length(data.Current("IDCondicionPago")) = 0 Then data.Current("IDCondicionPago") = dt.Rows(0)("IDCondicionPago")
+                        If Length(data.Current("IDDiaPago")) = 0 Then data.Current("IDDiaPago") = dt.Rows(0)("IDDiaPago")
                     End If
                 End If
             End If
@@ -459,7 +459,7 @@ Public Class OfertaLinea
     ''' </summary>
     <Task()> Public Shared Sub Confirmar(ByVal data As BusinessRuleData, ByVal services As ServiceProvider)
         Dim p As Negocio.Proveedor
-        Dim dr As DataTable
+        Dim dt As DataTable
         Dim Params As Business.General.Parametro
         data.Current("FechaConf") = Today
         If Length(data.Current("FechaEntr")) = 0 Then data.Current("FechaEntr") = data.Context("FechaEntrega")
@@ -473,11 +473,11 @@ Public Class OfertaLinea
         If Length(data.Current("IDFormaPago")) = 0 OrElse Length(data.Current("IDCondicionPago")) = 0 OrElse Length(data.Current("IDDiaPago")) = 0 Then
             If Length(data.Current("IDProveedor")) > 0 Then
                 p = New Negocio.Proveedor
-                dr = p.SelOnPrimaryKey(data.Current("IDProveedor"))
-                If Not dr Is Nothing AndAlso dr.Rows.Count > 0 Then
-                    If Length(data.Current("IDFormaPago")) = 0 Then data.Current("IDFormaPago") = dr.Rows(0)("IDFormaPago")
-                    If Length(data.Current("IDCondicionPago")) = 0 Then data.Current("IDCondicionPago") = dr.Rows(0)("IDCondicionPago")
-                    If Length(data.Current("IDDiaPago")) = 0 Then data.Current("IDDiaPago") = dr.Rows(0)("IDDiaPago")
+                dt = p.SelOnPrimaryKey(data.Current("IDProveedor"))
+                If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
+                    If Length(data.Current("IDFormaPago")) = 0 Then data.Current("IDFormaPago") = dt.Rows(0)("IDFormaPago")
+                    If Length(data.Current("IDCondicionPago")) = 0 Then data.Current("IDCondicionPago") = dt.Rows(0)("IDCondicionPago")
+                    If Length(data.Current("IDDiaPago")) = 0 Then data.Current("IDDiaPago") = dt.Rows(0)("IDDiaPago")
                 End If
             End If
         End If
