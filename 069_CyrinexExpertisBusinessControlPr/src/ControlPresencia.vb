@@ -516,7 +516,7 @@ Partial Public Class ControlPresencia
                 ' hayCambioDiaOperario is recomputed only when IDOperario changes. This relies on
                 ' the view being read in IDOperario, Fecha order. Under Option Compare Text the <>
                 ' below ignores case.
-                Dim intOperario As String = String.Empty
+                Dim IDOperarioAnterior As String = String.Empty
 
                 For Each row As DataRow In dtPresenciaDistinct.Rows
 
@@ -527,9 +527,9 @@ Partial Public Class ControlPresencia
                     End If
 
                     'Si es la primera vez que se ejecuta para un operario, comprobamos si tiene turnos con cambio de dia
-                    If intOperario <> row("IDOperario") Then
+                    If IDOperarioAnterior <> row("IDOperario") Then
 
-                        intOperario = CStr(row("IDOperario"))
+                        IDOperarioAnterior = CStr(row("IDOperario"))
 
                         ' Obtenemos la lista de tipos de turnos del calendario del operario
                         Dim listaTurnosOperario As List(Of String) = dtPresenciaDistinct.AsEnumerable().Where(Function(r) Not r.IsNull("IDTipoTurno") AndAlso CStr(r("IDOperario")).Equals(CStr(row("IDOperario")), StringComparison.OrdinalIgnoreCase)).Select(Function(r) CStr(r("IDTipoTurno")).ToLower()).Distinct.ToList()
