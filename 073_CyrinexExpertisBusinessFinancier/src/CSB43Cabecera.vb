@@ -264,7 +264,7 @@ Public Class CSB43Cabecera
 
         If oDataCSB43.Rows.Count > 0 Then
             Dim dr As DataRow
-            Dim dr2 As DataTable
+            Dim dtMovimiento As DataTable
             Dim dtApuntes As DataTable
             Dim bConciliado As Boolean
             Dim oConciliarMovimiento As DataConciliarMovimiento
@@ -307,14 +307,14 @@ Public Class CSB43Cabecera
 
                 ' Clone copies only the schema, and ImportRow brings the row in with its
                 ' Modified state. The table name tells UpdateTable which entity to save.
-                dr2 = dr.Table.Clone
-                dr2.TableName = "CSB43Movimientos"
-                dr2.ImportRow(dr)
+                dtMovimiento = dr.Table.Clone
+                dtMovimiento.TableName = "CSB43Movimientos"
+                dtMovimiento.ImportRow(dr)
 
                 ' Actualizamos la Información
                 AdminData.BeginTx()
                 BusinessHelper.UpdateTable(dtApuntes)
-                BusinessHelper.UpdateTable(dr2)
+                BusinessHelper.UpdateTable(dtMovimiento)
                 AdminData.CommitTx(True)
             Next
         Else

@@ -96,7 +96,7 @@ Public Class ContabilizacionInmat
             pVector(UBound(pVector)) = Nz(infoCrearApunte.IDEjercicio, pIDEjercicio)
             Dim intNAsiento As Integer
             Dim Filter As Engine.Filter
-            Dim drConfContable As DataTable
+            Dim dtConfContable As DataTable
 
             Dim row As System.Data.DataRow
             For Each row In dt.Rows
@@ -115,12 +115,12 @@ Public Class ContabilizacionInmat
                 ' Secuencia, so the entry lines come out in that order.
                 Filter.Add("Seleccion", Engine.FilterOperator.NotEqual, 0)
 
-                drConfContable = de.Filter("tbPlantillaContabilizacion", Filter, "Secuencia")
+                dtConfContable = de.Filter("tbPlantillaContabilizacion", Filter, "Secuencia")
 
-                If Not IsNothing(drConfContable) AndAlso drConfContable.Rows.Count > 0 Then
+                If Not IsNothing(dtConfContable) AndAlso dtConfContable.Rows.Count > 0 Then
 
 
-                    For Each rowConfig As DataRow In drConfContable.Rows
+                    For Each rowConfig As DataRow In dtConfContable.Rows
                         infoCrearApunte.NAsiento = intNAsiento
                         infoCrearApunte.DescApunte = rowConfig("DescApunte") & String.Empty
                         infoCrearApunte.IDCContable = rowConfig("IDCContable") & String.Empty
