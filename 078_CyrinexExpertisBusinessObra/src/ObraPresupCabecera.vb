@@ -1191,11 +1191,11 @@ Partial Public Class ObraPresupCabecera
 
     <Task()> Public Shared Function CopiarCabecera(ByVal data As dataCopia, ByVal services As ServiceProvider) As DataTable
         Dim cla As New ObraPresupCabecera
-        Dim drOrigen As DataTable = cla.SelOnPrimaryKey(data.IDOrigen)
+        Dim dtOrigen As DataTable = cla.SelOnPrimaryKey(data.IDOrigen)
         Dim dt As DataTable = cla.AddNew
         Dim drNew As DataRow = dt.NewRow
         'Efectuamos la copia
-        For Each dc As DataColumn In drOrigen.Columns
+        For Each dc As DataColumn In dtOrigen.Columns
             If dc.ColumnName <> "IDPresup" And dc.ColumnName <> "NumPresup" And _
                 dc.ColumnName <> "Estado" And _
                 dc.ColumnName <> "IDObra" And _
@@ -1204,7 +1204,7 @@ Partial Public Class ObraPresupCabecera
                 dc.ColumnName <> "ImpPresupVentaA" And _
                 dc.ColumnName <> "ImpQPresupA" And dc.ColumnName <> "ImpQPresupVentaA" And _
                 dc.ColumnName <> "IDContador" Then
-                drNew(dc.ColumnName) = drOrigen.Rows(0)(dc.ColumnName)
+                drNew(dc.ColumnName) = dtOrigen.Rows(0)(dc.ColumnName)
             End If
 
         Next

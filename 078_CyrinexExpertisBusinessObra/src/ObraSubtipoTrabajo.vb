@@ -150,16 +150,16 @@ Public Class ObraSubtipoTrabajo
         'este dato lo necesitamos para comprobar si hay una inversión en la finca ya que si ya hay una no se 
         'podra crear otra en la misma fecha.
         Dim docKey As New ObraSubtipoTrabajo
-        Dim drDatos As DataTable
-        drDatos = docKey.SelOnPrimaryKey(data.IDTipoObra, _
+        Dim dtDatos As DataTable
+        dtDatos = docKey.SelOnPrimaryKey(data.IDTipoObra, _
                                          data.IDTipoTrabajo, _
                                          data.IDSubtipoTrabajo)
 
         ' An unknown subtype gives False here, not an error as in ValidaSubTipoTrabajo.
-        If drDatos Is Nothing OrElse drDatos.Rows.Count = 0 Then Return False
+        If dtDatos Is Nothing OrElse dtDatos.Rows.Count = 0 Then Return False
 
         'comprobamos si es una inversión
-        If drDatos.Rows(0)("Inversion") = True Then
+        If dtDatos.Rows(0)("Inversion") = True Then
             Return True
         End If
 
@@ -173,8 +173,8 @@ Public Class ObraSubtipoTrabajo
         oFil.Add("FechaDesde", FilterOperator.LessThanOrEqual, data.FechaInicioTrabajo)
         oFil.Add("FechaHasta", FilterOperator.GreaterThanOrEqual, data.FechaInicioTrabajo)
         ' Any row of the view covering the start date makes the result True.
-        drDatos = New DataEngine().Filter("vBdgInversionObraFinca", oFil, Nothing, Nothing, False, False)
-        If Not drDatos Is Nothing AndAlso drDatos.Rows.Count > 0 Then
+        dtDatos = New DataEngine().Filter("vBdgInversionObraFinca", oFil, Nothing, Nothing, False, False)
+        If Not dtDatos Is Nothing AndAlso dtDatos.Rows.Count > 0 Then
             Return True
         End If
 
