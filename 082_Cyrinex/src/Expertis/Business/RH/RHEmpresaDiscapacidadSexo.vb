@@ -170,19 +170,19 @@ Namespace Expertis.Business.RH
             oDT = BusinessProcesses.ProcessServer.ExecuteTask(Of RHOperarioContrato.dataContratosVigentes, DataTable)(AddressOf RHOperarioContrato.GetContratosVigentes, data, services)
             If Not oDT Is Nothing AndAlso oDT.Rows.Count > 0 Then
                 Dim oRes As DataTable
-                Dim intOp As String
+                Dim IDOperarioAnterior As String
                 Dim oRow As DataRow
 
                 ' Clone copies the columns but no rows.
                 oRes = oDT.Clone
 
-                intOp = String.Empty
+                IDOperarioAnterior = String.Empty
                 For Each oRow In oDT.Select("", "IDOperario,FechaInicio DESC")
-                    If intOp <> oRow("IDOperario") Then
+                    If IDOperarioAnterior <> oRow("IDOperario") Then
                         oRes.Rows.Add(oRow.ItemArray)
                     End If
                     ' Updated on every row, so later rows of the same operario are skipped.
-                    intOp = oRow("IDOperario")
+                    IDOperarioAnterior = oRow("IDOperario")
                 Next
                 Return oRes
             Else
