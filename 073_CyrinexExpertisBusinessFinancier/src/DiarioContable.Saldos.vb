@@ -30,8 +30,7 @@ Partial Public Class DiarioContable
                 If blnManual Then f.Add(New BooleanFilterItem("ConciliacionManual", False))
         End Select
 
-        Dim dt As DataTable = New DataEngine().Filter(cnEntidad, f, "SUM(ImpDebeA) AS DebeA, SUM(ImpHaberA) AS HaberA, SUM(ImpApunteA) AS SaldoA", Nothing, False, False)
-        Return dt
+        Return New DataEngine().Filter(cnEntidad, f, "SUM(ImpDebeA) AS DebeA, SUM(ImpHaberA) AS HaberA, SUM(ImpApunteA) AS SaldoA", Nothing, False, False)
     End Function
 
     ''' <summary>

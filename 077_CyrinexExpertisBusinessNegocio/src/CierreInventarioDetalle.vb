@@ -162,8 +162,7 @@ Public Class CierreInventarioDetalle
         For Each dr As DataRow In dtDatos.Rows
             If dr.RowState <> DataRowState.Deleted AndAlso Length(dr("IDDetalle")) > 0 Then ids.Add(dr("IDDetalle"))
         Next
-        Dim dt As DataTable = New CierreInventarioDetalle().Filter(New InListFilterItem("IDDetalle", ids.ToArray, FilterType.Numeric))
-        Return dt
+        Return New CierreInventarioDetalle().Filter(New InListFilterItem("IDDetalle", ids.ToArray, FilterType.Numeric))
     End Function
 
     ''' <summary>Checks again the proposal of each closing the lines belong to.</summary>
