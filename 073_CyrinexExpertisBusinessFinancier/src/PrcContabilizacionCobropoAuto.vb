@@ -89,7 +89,7 @@ Partial Public Class PrcAddApuntesCobroAuto
         For Each row As DataRow In dtCobros.Rows
 
             If infoRemesa.Anticipo Then
-                If info.NuevaSituacion = 0 OrElse info.NuevaSituacion = 5 Then
+                If info.NuevaSituacion = enumCobroSituacion.Pendiente OrElse info.NuevaSituacion = enumCobroSituacion.Exento Then
                     ' Normalises the flag: any value other than Si becomes No. This only
                     ' happens for situations 0 and 5.
                     If row("Contabilizado") = enumCobroContabilizado.Si Then
