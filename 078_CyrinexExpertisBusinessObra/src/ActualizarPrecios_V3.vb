@@ -25,7 +25,7 @@ Partial Public Class ActualizarPrecios
         Dim dtVarios As DataTable
         Dim mDocument As DocumentoPresupuesto
 
-        If (data.TipoAccion = 0 OrElse data.TipoAccion = 3) Then
+        If (data.TipoAccion = enumTipoAccionPreciosObras.IncrementoImportes OrElse data.TipoAccion = enumTipoAccionPreciosObras.IncrementoMargenes) Then
             ' Computed once before the loop, so every line gets the same percentage.
             data.Porcentaje = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.CalcularPorcentaje, data, services)
 
@@ -46,7 +46,7 @@ Partial Public Class ActualizarPrecios
                     ' index (0) below throw.
                     drVariosPresup = mDocument.dtVarios.Select(sFilterVarios)
 
-                    If (data.TipoAccion = 0) Then
+                    If (data.TipoAccion = enumTipoAccionPreciosObras.IncrementoImportes) Then
                         If (data.TipoActualizacion = enumTipoActualizacionPreciosObras.ImporteAdjudicado) Then
                             ' data is also the input of IncrementarImporte, so Importe is
                             ' overwritten with this line's own amount before each call.
@@ -112,7 +112,7 @@ Partial Public Class ActualizarPrecios
         Dim ObraTrabajoBE As New ObraTrabajo()
         Dim dtTrabajo As DataTable
 
-        If (data.TipoAccion = 0 OrElse data.TipoAccion = 3) Then
+        If (data.TipoAccion = enumTipoAccionPreciosObras.IncrementoImportes OrElse data.TipoAccion = enumTipoAccionPreciosObras.IncrementoMargenes) Then
             data.Porcentaje = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.CalcularPorcentaje, data, services)
             ' Jobs are read from the database only to find their project; the edits go to the rows
             ' of the cached document.
@@ -133,7 +133,7 @@ Partial Public Class ActualizarPrecios
                     ' Only jobs with NoAcumular set are updated and queued for recalculation; the
                     ' others are skipped without notice.
                     If CBool(drTrabajoObra(0)("NoAcumular")) Then
-                        If (data.TipoAccion = 0) Then
+                        If (data.TipoAccion = enumTipoAccionPreciosObras.IncrementoImportes) Then
                             If (data.TipoActualizacion = enumTipoActualizacionPreciosObras.ImporteAdjudicado) Then
                                 data.Importe = CDbl(drTrabajoObra(0)("ImpPrevTrabajoA"))
                                 drTrabajoObra(0)("ImpPrevTrabajoA") = ProcessServer.ExecuteTask(Of datosActualizacionPrecios, Double)(AddressOf Obra.ActualizarPrecios.IncrementarImporte, data, services)
