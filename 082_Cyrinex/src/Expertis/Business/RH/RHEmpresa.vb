@@ -140,7 +140,7 @@ Namespace Expertis.Business.RH
                 Case "EmpresaPadre"
                     ' Setting a parent on a company that is already head is rejected rather than
                     ' cleared.
-                    If CType(Length(data.Value) > 0, Boolean) AndAlso Length(data.Current("EmpresaMatriz")) > 0 AndAlso CType(data.Current("EmpresaMatriz"), Boolean) Then
+                    If Length(data.Value) > 0 AndAlso Length(data.Current("EmpresaMatriz")) > 0 AndAlso CType(data.Current("EmpresaMatriz"), Boolean) Then
                         ApplicationService.GenerateError("No se puede establecer una Empresa Padre a una empresa que es Matriz.")
                     End If
             End Select
