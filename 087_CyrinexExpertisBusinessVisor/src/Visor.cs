@@ -204,9 +204,9 @@ namespace Cyrinex.Expertis.Business.Visor {
             DateTime endHour = default(DateTime);
             DateTime initHour = default(DateTime);
             int I = 0;
-            DataRow[] tempForEachVar = resultTable.Select();
-            for (I = 0; I < tempForEachVar.Length; I++) {
-                CurRow = tempForEachVar[I];
+            DataRow[] rows = resultTable.Select();
+            for (I = 0; I < rows.Length; I++) {
+                CurRow = rows[I];
                 // When IDCentro differs from the previous row, the CentroSrz already built for
                 // that id is reused if there is one; otherwise a new one starts. The query has no
                 // ORDER BY, so rows for one centre need not be contiguous.
@@ -218,7 +218,7 @@ namespace Cyrinex.Expertis.Business.Visor {
                         newCenter = new CentroSrz(Query);
                         // The array grows by one element per new centre, copying the existing entries
                         // each time.
-                        arrayCentros = (CentroSrz[])Utils.CopyArray((Array)arrayCentros, (Array)new CentroSrz[(arrayCentros.Length + 1)]);
+                        arrayCentros = (CentroSrz[])Utils.CopyArray(arrayCentros, new CentroSrz[(arrayCentros.Length + 1)]);
                         arrayCentros[arrayCentros.Length - 1] = newCenter;
                     }
                 }
@@ -302,9 +302,8 @@ namespace Cyrinex.Expertis.Business.Visor {
                     OrdenRuta opHelper = default(OrdenRuta);
                     OFSrz ofSrz = default(OFSrz);
                     OPSrz opSrz = default(OPSrz);
-                    OFSrz[] tempForEachVar = data.oOFsSrz;
-                    for (CurrentPos = 0; CurrentPos < tempForEachVar.Length; CurrentPos++) {
-                        ofSrz = tempForEachVar[CurrentPos];
+                    for (CurrentPos = 0; CurrentPos < data.oOFsSrz.Length; CurrentPos++) {
+                        ofSrz = data.oOFsSrz[CurrentPos];
                         // One OR filter collects every order id and another collects every
                         // operation id across all the linked lists, so each table is read with a
                         // single query.
@@ -326,9 +325,8 @@ namespace Cyrinex.Expertis.Business.Visor {
                     dvOpsTable = new DataView(resultTable2);
                     dvOpsTable.Sort = "IDOrdenRuta";
 
-                    OFSrz[] tempForEachVar2 = data.oOFsSrz;
-                    for (CurrentPos = 0; CurrentPos < tempForEachVar2.Length; CurrentPos++) {
-                        ofSrz = tempForEachVar2[CurrentPos];
+                    for (CurrentPos = 0; CurrentPos < data.oOFsSrz.Length; CurrentPos++) {
+                        ofSrz = data.oOFsSrz[CurrentPos];
                         // Order dates and state are written only when at least one programmed date
                         // differs from DateTime.MinValue, which the client uses for "no change".
                         // Operations are still processed either way.
@@ -389,9 +387,8 @@ namespace Cyrinex.Expertis.Business.Visor {
                     DataView dvCentsTable = default(DataView);
                     Centro helperCent = default(Centro);
                     CentroSrz centSrz = default(CentroSrz);
-                    CentroSrz[] tempForEachVar3 = data.oCentrosSrz;
-                    for (CurrentPos = 0; CurrentPos < tempForEachVar3.Length; CurrentPos++) {
-                        centSrz = tempForEachVar3[CurrentPos];
+                    for (CurrentPos = 0; CurrentPos < data.oCentrosSrz.Length; CurrentPos++) {
+                        centSrz = data.oCentrosSrz[CurrentPos];
                         baseFilter.Add("IdCentro", centSrz.IDCentro);
                     }
 
@@ -399,9 +396,8 @@ namespace Cyrinex.Expertis.Business.Visor {
                     resultTable3 = helperCent.Filter(baseFilter, null, null);
                     dvCentsTable = new DataView(resultTable3);
                     dvCentsTable.Sort = "IDCentro";
-                    CentroSrz[] tempForEachVar4 = data.oCentrosSrz;
-                    for (CurrentPos = 0; CurrentPos < tempForEachVar4.Length; CurrentPos++) {
-                        centSrz = tempForEachVar4[CurrentPos];
+                    for (CurrentPos = 0; CurrentPos < data.oCentrosSrz.Length; CurrentPos++) {
+                        centSrz = data.oCentrosSrz[CurrentPos];
                         int vcPos = dvCentsTable.Find(centSrz.IDCentro);
                         if (vcPos >= 0 && dvCentsTable[vcPos] != null) {
                             dvCentsTable[vcPos]["ProgVisible"] = centSrz.Visible;
@@ -417,9 +413,8 @@ namespace Cyrinex.Expertis.Business.Visor {
                     DataView dvPedidosTable = default(DataView);
                     PedidoVentaLinea helperPedido = default(PedidoVentaLinea);
                     PedidoSrz pedidoSrz = default(PedidoSrz);
-                    PedidoSrz[] tempForEachVar5 = data.oPedidosSrz;
-                    for (CurrentPos = 0; CurrentPos < tempForEachVar5.Length; CurrentPos++) {
-                        pedidoSrz = tempForEachVar5[CurrentPos];
+                    for (CurrentPos = 0; CurrentPos < data.oPedidosSrz.Length; CurrentPos++) {
+                        pedidoSrz = data.oPedidosSrz[CurrentPos];
                         baseFilter.Add("IdLineaPedido", pedidoSrz.IDLineaPedido);
                     }
 
@@ -427,9 +422,8 @@ namespace Cyrinex.Expertis.Business.Visor {
                     resultTable4 = helperPedido.Filter(baseFilter, null, null);
                     dvPedidosTable = new DataView(resultTable4);
                     dvPedidosTable.Sort = "IdLineaPedido";
-                    PedidoSrz[] tempForEachVar6 = data.oPedidosSrz;
-                    for (CurrentPos = 0; CurrentPos < tempForEachVar6.Length; CurrentPos++) {
-                        pedidoSrz = tempForEachVar6[CurrentPos];
+                    for (CurrentPos = 0; CurrentPos < data.oPedidosSrz.Length; CurrentPos++) {
+                        pedidoSrz = data.oPedidosSrz[CurrentPos];
                         int vlPos = dvPedidosTable.Find(pedidoSrz.IDLineaPedido);
                         if (vlPos >= 0 && dvPedidosTable[vlPos] != null) {
                             dvPedidosTable[vlPos]["FechaEntrega"] = pedidoSrz.FechaEntrega;
