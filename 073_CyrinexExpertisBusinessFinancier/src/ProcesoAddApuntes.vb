@@ -473,7 +473,7 @@ Partial Public Class ProcesoAddApuntes
                 ' unbalanced.
                 decTotalDescuadre = CType(Int(Abs(decTotalDescuadre * 10 ^ infoMoneda.NDecimalesImporte)), Decimal)
             End If
-            bAsientosDescuadrados = CBool(decTotalDescuadre <> 0)
+            bAsientosDescuadrados = decTotalDescuadre <> 0
         End If
         Return bAsientosDescuadrados
     End Function
