@@ -141,7 +141,7 @@ Public Class GenerarFicheros
 
     ''' <summary>Numeric field: right aligned, padded with zeros.</summary>
     Private Shared Function Numero(ByVal valor As Object, ByVal ancho As Integer) As String
-        Dim s As String = CStr(valor & String.Empty)
+        Dim s As String = valor & String.Empty
         If s.Length = 0 Then s = "0"
         If s.Length > ancho Then s = s.Substring(s.Length - ancho)
         Return s.PadLeft(ancho, "0"c)
