@@ -27,7 +27,7 @@ Partial Public Class DiarioContable
             strDesglose = "CtlCIComparacionSaldoPagoFecha"
         End If
 
-        dtDesglose = DirectCast(de.Filter(strDesglose, data.Filtro), DataTable)
+        dtDesglose = de.Filter(strDesglose, data.Filtro)
         If Not IsNothing(dtDesglose) AndAlso dtDesglose.Rows.Count > 0 Then
             Dim fil As New Filter
             fil.Add(New BooleanFilterItem("Predeterminado", True))
