@@ -48,7 +48,7 @@ Namespace Global.Cyrinex.Expertis.Business.Financiero
                 Dim idDocumento As Integer
                 Dim llAlbaran As List(Of DataRow)
                 ' These are rows posted in a closed month or a closed fiscal year.
-                llAlbaran = data.ElementosDescontabilizar.AsEnumerable().Where(Function(d) CBool(Not d.IsNull("MesCierre")) OrElse CBool(d("EjercicioCerrado") <> 0)).ToList()
+                llAlbaran = data.ElementosDescontabilizar.AsEnumerable().Where(Function(d) Not d.IsNull("MesCierre") OrElse CBool(d("EjercicioCerrado") <> 0)).ToList()
 
                 If llAlbaran.Count > 0 Then
                     ' Closed-period rows stop the run in every mode.
