@@ -153,7 +153,7 @@ Public Class EMCSIE118RcVX_CertRecep_Inter
                         ' Excess (E) is stored as positive and shortage as negative, whatever sign
                         ' arrives; e.g. 5 with E gives 5, otherwise -5.
                         If CBool(Nz(aLinea(0)("TienePerdidasExcesos"), False)) AndAlso _
-                        CBool(lin.CantidadExcesoFaltaSpecified) Then _
+                        lin.CantidadExcesoFaltaSpecified Then _
                             aLinea(0)("QExcesoFalta") = IIf(lin.IndicadorExcesosFaltas = IndicadorExcesosFaltas.E, Math.Abs(lin.CantidadExcesoFalta), -1 * Math.Abs(lin.CantidadExcesoFalta))
                         If lin.CantidadRechazadaSpecified Then _
                             aLinea(0)("QRechazada") = lin.CantidadRechazada
