@@ -628,8 +628,8 @@ Namespace Expertis.Business.RH
 
             ' DaysInMonth raises an error for a month outside 1-12. For example, 2024 and 2 give 1
             ' Feb 2024 to 29 Feb 2024.
-            Dim ultimoDiaMes As Date = New Date(CType(data.Año, Integer), CType(data.Mes, Integer), DateTime.DaysInMonth(CType(data.Año, Integer), data.Mes))
-            Dim primerDiaMes As New Date(CType(data.Año, Integer), CType(data.Mes, Integer), 1)
+            Dim ultimoDiaMes As Date = New Date(data.Año, data.Mes, DateTime.DaysInMonth(data.Año, data.Mes))
+            Dim primerDiaMes As New Date(data.Año, data.Mes, 1)
 
             fContrato = New Filter
             foContrato = New Filter(FilterUnionOperator.Or)
