@@ -431,7 +431,7 @@ Public Class EMCSIE113VX_DAA_CambioDest_Inter
                 Dim DAAC As New BdgDAACabecera()
                 ' If the DAA no longer exists, the acceptance is dropped without writing any
                 ' row.
-                dtDAA = DAAC.Filter(New FilterItem("IDDaa", CType(data.IDDaa, Guid)))
+                dtDAA = DAAC.Filter(New FilterItem("IDDaa", data.IDDaa))
                 If dtDAA.Rows.Count > 0 Then
 
                     ' Validaciones en Expertis CambioDestinoDAA
