@@ -248,7 +248,7 @@ Partial Public Class DiarioContable
            Dim fil As New Filter
            Dim fCC As New Filter(FilterUnionOperator.Or)
 
-           Select Case CType(data.Tipo, enumTipoUsuario)
+           Select Case data.Tipo
                Case enumTipoUsuario.Cliente
                    Dim clieInfo As ClienteInfo
 

@@ -40,7 +40,7 @@ Partial Public Class DiarioContable
 
                 ' A FechaAsiento equal to DateTime.MinValue counts as unset, and the entry
                 ' takes today's date. Mes follows from whichever date is used.
-                Dim dFecApunte As Date = IIf(CType(data.FechaAsiento, Date) <> DateTime.MinValue, data.FechaAsiento, Today)
+                Dim dFecApunte As Date = IIf(data.FechaAsiento <> DateTime.MinValue, data.FechaAsiento, Today)
                 Dim ar As ParametroAnalitica = services.GetService(Of ParametroAnalitica)()
                 ' Only the rows with an opening or a closing stock are posted: those with both at 0
                 ' are left out, as the regularisation screen warns.

@@ -875,7 +875,7 @@ Partial Public Class ProcesoContabilizacion
     ' The management centre is chosen in this order: the one on the entry, then the user's, then
     ' the default from the analytic parameters. It may end up empty if none is set.
     If Not data.Apte Is Nothing AndAlso Length(data.Apte.IDCentroGestion) > 0 Then 'Prioridad al centro de gestión introducido en el apunte
-      Analitica = CType(data.Apte, Apunte).IDCentroGestion
+      Analitica = data.Apte.IDCentroGestion
     End If
 
     If Length(Analitica) = 0 Then 'En caso contrario saco el centro de gestión del usuario
@@ -1009,7 +1009,7 @@ Partial Public Class ProcesoContabilizacion
         ' Por último el indicado en los parámetros generales          
         Dim IDCentroGestion As String = String.Empty
         If Not data.Apte Is Nothing AndAlso Length(data.Apte.IDCentroGestion) > 0 Then 'Prioridad al centro de gestión introducido en el apunte
-          IDCentroGestion = CType(data.Apte, Apunte).IDCentroGestion
+          IDCentroGestion = data.Apte.IDCentroGestion
         End If
 
         Dim ucg As New UsuarioCentroGestion.UsuarioCentroGestionInfo
