@@ -241,7 +241,7 @@ Public Class IncidenciaInterna
     Private Shared Function ObtenerdtDeString(ByVal whereSQL As String, ByVal cSql As String, ByVal cGroup As String) As DataTable
         Dim sb As New StringBuilder
         sb.Append(cSql)
-        If whereSQL.Length > 0 Then sb.Append(" WHERE " + whereSQL.ToString)
+        If whereSQL.Length > 0 Then sb.Append(" WHERE " + whereSQL)
         If Length(cGroup) > 0 Then
             sb.Append(" GROUP BY ")
             sb.Append(cGroup)
