@@ -418,9 +418,7 @@ Public Class SIIGeneral
     <Task()> Public Shared Function GetFiltroActualizacionesMasivas(ByVal data As Object, ByVal services As ServiceProvider) As Filter
         ' Returns an And filter with no conditions, so the bulk update queries are not
         ' narrowed here.
-        Dim fIlt As Filter = New Filter(FilterUnionOperator.And)
-
-        Return fIlt
+        Return New Filter(FilterUnionOperator.And)
     End Function
 
 #End Region
