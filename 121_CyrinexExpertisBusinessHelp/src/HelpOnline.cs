@@ -7,7 +7,6 @@ using Cyrinex.Expertis.Engine.DAL;
 using Cyrinex.Expertis.Engine.SystemDataObjects;
 using System.Data.SqlClient;
 using System.Configuration;
-using System.Runtime.CompilerServices;
 using Microsoft.VisualBasic.CompilerServices;
 using Cyrinex.Expertis.Engine.DataObjects;
 using Cyrinex.Expertis.Engine.BE.BusinessProcesses;
@@ -117,11 +116,11 @@ namespace Cyrinex.Expertis.Business.Help
                     // be read from there.
                     if (dr.RowState == DataRowState.Deleted)
                     {
-                        filter.Add(new NumberFilterItem("IDEmpresaIncidencia", RuntimeHelpers.GetObjectValue(dr["IDEmpresaIncidencia", DataRowVersion.Original])));
+                        filter.Add(new NumberFilterItem("IDEmpresaIncidencia", dr["IDEmpresaIncidencia", DataRowVersion.Original]));
                     }
                     else
                     {
-                        filter.Add(new NumberFilterItem("IDEmpresaIncidencia", RuntimeHelpers.GetObjectValue(dr["IDEmpresaIncidencia"])));
+                        filter.Add(new NumberFilterItem("IDEmpresaIncidencia", dr["IDEmpresaIncidencia"]));
                     }
 
                     oData = GetDatos("tbEmpresaIncidencia", filter);
@@ -137,11 +136,11 @@ namespace Cyrinex.Expertis.Business.Help
                             {
                                 if (dr.RowState == DataRowState.Deleted)
                                 {
-                                    oData.Rows[0][col.ColumnName] = RuntimeHelpers.GetObjectValue(dr[col.ColumnName, DataRowVersion.Original]);
+                                    oData.Rows[0][col.ColumnName] = dr[col.ColumnName, DataRowVersion.Original];
                                 }
                                 else
                                 {
-                                    oData.Rows[0][col.ColumnName] = RuntimeHelpers.GetObjectValue(dr[col.ColumnName]);
+                                    oData.Rows[0][col.ColumnName] = dr[col.ColumnName];
                                 }
                             }
                         }
