@@ -403,12 +403,12 @@ Partial Public Class MntoAlbaranVenta
            Dim htParams As Hashtable
 
            ' An empty IDAlbaran on the grid row means no line is selected, and nothing opens.
-           If Length(CType(GridLineaAlbaran, Grid).GetValue("IDAlbaran")) > 0 Then
+           If Length(GridLineaAlbaran.GetValue("IDAlbaran")) > 0 Then
 
                htParams = New Hashtable
-               htParams.Add("IDArticulo", CType(GridLineaAlbaran, Grid).GetValue("IDArticulo"))
+               htParams.Add("IDArticulo", GridLineaAlbaran.GetValue("IDArticulo"))
 
-               DtLote = New AlbaranVentaLote().Filter(New FilterItem("IDLineaAlbaran", FilterOperator.Equal, CType(GridLineaAlbaran, Grid).GetValue("IDLineaAlbaran")), Nothing, Nothing)
+               DtLote = New AlbaranVentaLote().Filter(New FilterItem("IDLineaAlbaran", FilterOperator.Equal, GridLineaAlbaran.GetValue("IDLineaAlbaran")), Nothing, Nothing)
                If Not DtLote Is Nothing AndAlso DtLote.Rows.Count > 0 Then
                    htParams.Add("Lote", DtLote.Rows(0).Item("Lote"))
                End If
