@@ -80,7 +80,7 @@ Public Class CtrlContenedorRecurso
                         ' Only the first photo is shown. Image.FromStream needs its stream open
                         ' for as long as the image lives, so the stream is not disposed here.
                         Dim datosImagen As New IO.MemoryStream(CType(MFotos.Rows(0).Item("Foto"), Byte()))
-                        Foto.Image = Image.FromStream(CType(datosImagen, IO.Stream))
+                        Foto.Image = Image.FromStream(datosImagen)
                     End If
                     AddHandler Foto.Click, AddressOf ClickMat
 
@@ -101,7 +101,7 @@ Public Class CtrlContenedorRecurso
 
         ' A Fixed3D border marks the one selected photo at 120x120. Clicking it again deselects it
         ' and hides the calendar.
-        If CType(Foto, PictureBox).BorderStyle = BorderStyle.FixedSingle Then
+        If Foto.BorderStyle = BorderStyle.FixedSingle Then
             FlwMateriales.SuspendLayout()
             For Each Item As PictureBox In FlwMateriales.Controls
                 If Item.BorderStyle = BorderStyle.Fixed3D Then
@@ -113,9 +113,9 @@ Public Class CtrlContenedorRecurso
                 End If
             Next
 
-            CType(Foto, PictureBox).BorderStyle = BorderStyle.Fixed3D
-            CType(Foto, PictureBox).Width = 120
-            CType(Foto, PictureBox).Height = 120
+            Foto.BorderStyle = BorderStyle.Fixed3D
+            Foto.Width = 120
+            Foto.Height = 120
 
             FlwMateriales.ResumeLayout()
 
@@ -126,10 +126,10 @@ Public Class CtrlContenedorRecurso
 
             SplContenedor.Panel2Collapsed = False
 
-        ElseIf CType(Foto, PictureBox).BorderStyle = BorderStyle.Fixed3D Then
-            CType(Foto, PictureBox).BorderStyle = BorderStyle.FixedSingle
-            CType(Foto, PictureBox).Width = 80
-            CType(Foto, PictureBox).Height = 80
+        ElseIf Foto.BorderStyle = BorderStyle.Fixed3D Then
+            Foto.BorderStyle = BorderStyle.FixedSingle
+            Foto.Width = 80
+            Foto.Height = 80
             SplContenedor.Panel2Collapsed = True
         End If
 
