@@ -10,8 +10,8 @@ Partial Public Class FossVino
     Private Sub LeerAnalisisVinoCsvFoss()
         Dim fichero As String = GetFicheroExcel()
         If Length(fichero) = 0 Then Exit Sub
-        Dim desde As String = CType(Me.clbFechaDesde, CalendarBox).Text
-        Dim hasta As String = CType(Me.clbFechaHasta, CalendarBox).Text
+        Dim desde As String = Me.clbFechaDesde.Text
+        Dim hasta As String = Me.clbFechaHasta.Text
         Dim resultDt As DataTable = InitDTResult()
         Dim strSampIdtemp As String = String.Empty
         Dim strSamp As String = String.Empty

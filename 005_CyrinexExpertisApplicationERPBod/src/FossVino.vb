@@ -222,7 +222,7 @@ Partial Public Class FossVino
                 Dim queryString As String
                 ' The Access WHERE clause is composed from the text of the top date panel. When
                 ' the composed text is empty, the whole "Consulta" query is read.
-                Dim paramFilter As New BdgFossVino.StAccessFilterCompose(CType(Me.clbFechaDesde, CalendarBox).Text, CType(Me.clbFechaHasta, CalendarBox).Text)
+                Dim paramFilter As New BdgFossVino.StAccessFilterCompose(Me.clbFechaDesde.Text, Me.clbFechaHasta.Text)
                 queryString = ExpertisApp.ExecuteTask(Of BdgFossVino.StAccessFilterCompose, String)(AddressOf BdgFossVino.AccessFilterCompose, paramFilter)
 
                 Dim sql As String = "select * from Consulta"
@@ -379,7 +379,7 @@ Partial Public Class FossVino
                     ' filter dates.
                     While strLine IsNot Nothing
 
-                        Dim paramlinea As New BdgFossVino.StProcesarLineFossVino(strLine, dtAnalisis, CType(Me.clbFechaDesde, CalendarBox).Text, CType(Me.clbFechaHasta, CalendarBox).Text, resultDt)
+                        Dim paramlinea As New BdgFossVino.StProcesarLineFossVino(strLine, dtAnalisis, Me.clbFechaDesde.Text, Me.clbFechaHasta.Text, resultDt)
                         resultDt = ExpertisApp.ExecuteTask(Of BdgFossVino.StProcesarLineFossVino, DataTable)(AddressOf BdgFossVino.ProcesarLineFossVino, paramlinea)
 
                         strLine = myFile.ReadLine
