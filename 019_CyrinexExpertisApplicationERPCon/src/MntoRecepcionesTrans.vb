@@ -134,7 +134,7 @@ Partial Public Class MntoRecepcionesTrans
             ' articulo holds the line id and ArticuloS the article code; the dialog is keyed
             ' by both.
             articulo = CInt(jngGenerarTrans.GetValue("IDAlbaranTransferenciaLinea"))
-            ArticuloS = CStr(CStr(Nz(jngGenerarTrans.GetValue("IDArticulo"), Nothing)))
+            ArticuloS = CStr(Nz(jngGenerarTrans.GetValue("IDArticulo"), Nothing))
             idAlmacenOrigen = CStr(Nz(jngGenerarTrans.GetValue("IDAlmacenOrigen"), Nothing))
             idAlmacenDestino = CStr(Nz(jngGenerarTrans.GetValue("IDAlmacenDestino"), Nothing))
             Cant = CDbl(Nz(jngGenerarTrans.GetValue("CantidadTransferida"), 0))
