@@ -454,17 +454,13 @@ Partial Public Class MntoTPV
     ''' Configura los tipos de fuente
     ''' </summary>
     Protected Overridable Sub ConfigureFonts()
-        Dim InTitleFont As Font = mInTitleFont
-        LblMainQuantity.Font = InTitleFont
-        Dim tempFont1 As Font = mTempFont1
-        LblIVA.Font = tempFont1
-        Dim tempFont2 As Font = mTempFont2
-        LblBI.Font = tempFont2
-        lblImpRE.Font = tempFont2
-        LblUnits.Font = tempFont2
-        cboTarifa.Font = tempFont2
-        Dim tempFont3 As Font = mTempFont3
-        TxtCodigo.Font = tempFont3
+        LblMainQuantity.Font = mInTitleFont
+        LblIVA.Font = mTempFont1
+        LblBI.Font = mTempFont2
+        lblImpRE.Font = mTempFont2
+        LblUnits.Font = mTempFont2
+        cboTarifa.Font = mTempFont2
+        TxtCodigo.Font = mTempFont3
     End Sub
 
     ''' <summary>

@@ -157,18 +157,14 @@ Partial Public Class MntoTPVPV
     End Sub
 
     Protected Overridable Sub ConfigureFonts()
-        Dim fontBi As Font = mFontBi
-        Me.LblMainQuantity.Font = fontBi
+        Me.LblMainQuantity.Font = mFontBi
 
-        Dim fontIva As Font = mFontIva
-        Me.LblIVA.Font = fontIva
+        Me.LblIVA.Font = mFontIva
 
-        Dim fontBI2 As Font = mFontBI2
-        Me.LblBI.Font = fontBI2
-        Me.LblUnits.Font = fontBI2
-        Me.cboTarifa.Font = fontBI2
-        Dim fontTxtCod As Font = mFontTxtCod
-        Me.TxtCodigo.Font = fontTxtCod
+        Me.LblBI.Font = mFontBI2
+        Me.LblUnits.Font = mFontBI2
+        Me.cboTarifa.Font = mFontBI2
+        Me.TxtCodigo.Font = mFontTxtCod
     End Sub
 
     Protected Overridable Sub ActiveForm()
