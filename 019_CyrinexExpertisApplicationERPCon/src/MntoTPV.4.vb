@@ -19,9 +19,9 @@ Partial Public Class MntoTPV
     'DATOS DE TPV
     'DESGLOSE DE LOTES
     Private mInTitleFont As New Font("Verdana", 24, FontStyle.Bold)
-    Private mTempFont1 As New Font("Verdana", 7, FontStyle.Bold)
-    Private mTempFont2 As New Font("Verdana", 7)
-    Private mTempFont3 As New Font("Verdana", 16)
+    Private mFontIva As New Font("Verdana", 7, FontStyle.Bold)
+    Private mFontBI As New Font("Verdana", 7)
+    Private mFontTxtCod As New Font("Verdana", 16)
 #End Region
 
 #Region " Controles "
@@ -455,12 +455,12 @@ Partial Public Class MntoTPV
     ''' </summary>
     Protected Overridable Sub ConfigureFonts()
         LblMainQuantity.Font = mInTitleFont
-        LblIVA.Font = mTempFont1
-        LblBI.Font = mTempFont2
-        lblImpRE.Font = mTempFont2
-        LblUnits.Font = mTempFont2
-        cboTarifa.Font = mTempFont2
-        TxtCodigo.Font = mTempFont3
+        LblIVA.Font = mFontIva
+        LblBI.Font = mFontBI
+        lblImpRE.Font = mFontBI
+        LblUnits.Font = mFontBI
+        cboTarifa.Font = mFontBI
+        TxtCodigo.Font = mFontTxtCod
     End Sub
 
     ''' <summary>

@@ -17,9 +17,9 @@ Partial Public Class MntoTPVPV
     Public WithEvents BtnUpArt As Cyrinex.Expertis.Engine.UI.Button
     Public WithEvents BtnDownArt As Cyrinex.Expertis.Engine.UI.Button
 
-    Private mFontBi As New Font("Verdana", 32, FontStyle.Bold)
+    Private mFontMainQuantity As New Font("Verdana", 32, FontStyle.Bold)
     Private mFontIva As New Font("Verdana", 10, FontStyle.Bold)
-    Private mFontBI2 As New Font("Verdana", 10, FontStyle.Regular)
+    Private mFontBI As New Font("Verdana", 10, FontStyle.Regular)
     Private mFontTxtCod As New Font("Verdana", 16, FontStyle.Regular)
 
 #Region " Load Layout "
@@ -157,13 +157,13 @@ Partial Public Class MntoTPVPV
     End Sub
 
     Protected Overridable Sub ConfigureFonts()
-        Me.LblMainQuantity.Font = mFontBi
+        Me.LblMainQuantity.Font = mFontMainQuantity
 
         Me.LblIVA.Font = mFontIva
 
-        Me.LblBI.Font = mFontBI2
-        Me.LblUnits.Font = mFontBI2
-        Me.cboTarifa.Font = mFontBI2
+        Me.LblBI.Font = mFontBI
+        Me.LblUnits.Font = mFontBI
+        Me.cboTarifa.Font = mFontBI
         Me.TxtCodigo.Font = mFontTxtCod
     End Sub
 
