@@ -163,12 +163,12 @@ Public Class frmFactura
             FacturaIMP.AppendLine("----------------------------------------")
             FacturaIMP.AppendLine("ARTICULO         UNID. PREC. DTO.   IMP.")
             FacturaIMP.AppendLine("----------------------------------------")
-            Dim dr5 As DataRow
-            For Each dr5 In dtFacturatpv.Rows
+            Dim drLinea As DataRow
+            For Each drLinea In dtFacturatpv.Rows
                 ' Column widths 14+1+3+1+8+1+3+1+8 add up to the 40 characters of the dashed
                 ' rule. Left cuts longer values: a price of 12345.67 formats as "12,345.67",
                 ' nine characters, and prints as "12,345.6".
-                FacturaIMP.AppendLine(Strings.Left(String.Format("{0,-14}", dr5("DescArticulo")), 14) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Cantidad"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Precio"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Dto1"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Importe"), "#,0.00")), 8))
+                FacturaIMP.AppendLine(Strings.Left(String.Format("{0,-14}", drLinea("DescArticulo")), 14) & " " & Strings.Left(String.Format("{0,3}", Format(drLinea("Cantidad"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(drLinea("Precio"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,3}", Format(drLinea("Dto1"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(drLinea("Importe"), "#,0.00")), 8))
             Next
             FacturaIMP.AppendLine("----------------------------------------")
             FacturaIMP.AppendLine()
@@ -223,9 +223,9 @@ Public Class frmFactura
             OpenFicheroSplitter.WriteLine("----------------------------------------")
             OpenFicheroSplitter.WriteLine("ARTICULO         UNID. PREC. DTO.   IMP.")
             OpenFicheroSplitter.WriteLine("----------------------------------------")
-            Dim dr5 As DataRow
-            For Each dr5 In dtFacturatpv.Rows
-                OpenFicheroSplitter.WriteLine(Strings.Left(String.Format("{0,-14}", dr5("DescArticulo")), 14) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Cantidad"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Precio"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,3}", Format(dr5("Dto1"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(dr5("Importe"), "#,0.00")), 8))
+            Dim drLinea As DataRow
+            For Each drLinea In dtFacturatpv.Rows
+                OpenFicheroSplitter.WriteLine(Strings.Left(String.Format("{0,-14}", drLinea("DescArticulo")), 14) & " " & Strings.Left(String.Format("{0,3}", Format(drLinea("Cantidad"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(drLinea("Precio"), "#,0.00")), 8) & " " & Strings.Left(String.Format("{0,3}", Format(drLinea("Dto1"), "#0")), 3) & " " & Strings.Left(String.Format("{0,8}", Format(drLinea("Importe"), "#,0.00")), 8))
             Next
             OpenFicheroSplitter.WriteLine("----------------------------------------")
             OpenFicheroSplitter.WriteLine()
