@@ -92,8 +92,8 @@ Public Class FrmMultCodBarras
     End Sub
 
     Private Function GridContainsCodBarras(ByVal codbarras As String) As Boolean
-        Dim dtb2 As DataTable = CType(Me.GrdCodBarras.DataSource, DataTable)
-        For Each r As DataRow In dtb2.Rows
+        Dim dtbGrid As DataTable = CType(Me.GrdCodBarras.DataSource, DataTable)
+        For Each r As DataRow In dtbGrid.Rows
             If (r.RowState <> DataRowState.Deleted) AndAlso (Not r.IsNull("CodigoBarras")) _
                 AndAlso (CStr(r("CodigoBarras")) = codbarras) Then
                 Return True
