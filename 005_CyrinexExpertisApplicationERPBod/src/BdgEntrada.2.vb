@@ -17,7 +17,7 @@ Partial Public Class BdgEntrada
     Private Sub jsgCartillista_AddingRecord(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles jsgCartillista.AddingRecord
         Dim dbl As Double
         Dim TotDeclarado As Double
-        Dim dbl2 As Double = 100
+        Dim dblRestoPorcentaje As Double = 100
         Dim dataRow As DataRow
         Dim dt As DataTable
 
@@ -43,13 +43,13 @@ Partial Public Class BdgEntrada
                 For Each dataRow In dt.Rows
                     If dataRow.RowState <> DataRowState.Deleted Then
                         dbl = dbl - dataRow("Declarado")
-                        dbl2 = dbl2 - dataRow("Porcentaje")
+                        dblRestoPorcentaje = dblRestoPorcentaje - dataRow("Porcentaje")
                     End If
                 Next
             End If
             'Si el resto es menor que cero no realizamos la carga
             If dbl >= 0 Then jsgCartillista.SetValue("Declarado", dbl)
-            If dbl2 >= 0 Then jsgCartillista.SetValue("Porcentaje", dbl2)
+            If dblRestoPorcentaje >= 0 Then jsgCartillista.SetValue("Porcentaje", dblRestoPorcentaje)
         End If
 
         ' Talon is set on every new line, whether or not the remainder was applied.
@@ -68,7 +68,7 @@ Partial Public Class BdgEntrada
     Private Sub GridFacturacion_AddingRecord(ByVal sender As Object, ByVal e As CancelEventArgs) Handles GridFacturacion.AddingRecord
         Dim dbl As Double
         Dim TotDeclarado As Double
-        Dim dbl2 As Double = 100
+        Dim dblRestoPorcentaje As Double = 100
         Dim dataRow As DataRow
         Dim dt As DataTable
         Dim tvar As BdgTipoVariedad
@@ -93,13 +93,13 @@ Partial Public Class BdgEntrada
             If Not dt Is Nothing Then
                 For Each dataRow In dt.Rows
                     If dataRow.RowState <> DataRowState.Deleted Then
-                        dbl2 = dbl2 - dataRow("Porcentaje")
+                        dblRestoPorcentaje = dblRestoPorcentaje - dataRow("Porcentaje")
                         TotDeclarado = TotDeclarado - dataRow("Declarado")
                     End If
                 Next
             End If
             'Si el resto es menor que cero no realizamos la carga
-            If dbl2 >= 0 Then GridFacturacion.SetValue("Porcentaje", dbl2)
+            If dblRestoPorcentaje >= 0 Then GridFacturacion.SetValue("Porcentaje", dblRestoPorcentaje)
             If TotDeclarado >= 0 Then GridFacturacion.SetValue("Declarado", TotDeclarado)
             ' The variety type is fetched only when a variety is entered, and only for lines that
             ' got the remainder.
