@@ -161,11 +161,11 @@ Public Class CIDiarioConsolidacion
                 Dim fil1 As New Filter(FilterUnionOperator.Or)
                 ' A Guid set to Nothing is Guid.Empty, so "no selection" and an empty Guid both
                 ' skip the company condition below.
-                Dim aux2 As Guid = Nothing
+                Dim idEmpresa As Guid = Nothing
                 If Not FwiEmpresaConsolidacion.Value Is Nothing AndAlso Not IsDBNull(FwiEmpresaConsolidacion.Value) Then
-                    aux2 = CType(FwiEmpresaConsolidacion.Value, Guid)
+                    idEmpresa = CType(FwiEmpresaConsolidacion.Value, Guid)
                 End If
-                If Not aux2.Equals(Guid.Empty) Then
+                If Not idEmpresa.Equals(Guid.Empty) Then
                     fil1.Add(New GuidFilterItem("IDBBDDConsolidacion", FilterOperator.Equal, FwiEmpresaConsolidacion.Value))
                     ' This nested filter is added only when a company is selected.
                     Dim fNull As New Filter
@@ -188,12 +188,12 @@ Public Class CIDiarioConsolidacion
             ' FilterClearing sets this combo to DBNull.Value, and CType of DBNull to Guid throws
             ' InvalidCastException, so DBNull is excluded before the cast below.
             If Not IsDBNull(FwiEmpresaConsolidacion.Value) Then
-                Dim aux2 As Guid = Nothing
+                Dim idEmpresa As Guid = Nothing
                 If Not FwiEmpresaConsolidacion.Value Is Nothing Then
-                    aux2 = CType(FwiEmpresaConsolidacion.Value, Guid)
+                    idEmpresa = CType(FwiEmpresaConsolidacion.Value, Guid)
                 End If
 
-                If Not aux2.Equals(Guid.Empty) Then
+                If Not idEmpresa.Equals(Guid.Empty) Then
                     fil.Add(New GuidFilterItem("IDBBDDConsolidacion", FilterOperator.Equal, FwiEmpresaConsolidacion.Value))
                     Dim fNull As New Filter
                     fNull.Add(New IsNullFilterItem("IDBBDDConsolidacion"))
