@@ -602,9 +602,9 @@ Public Class CIFactElect
             ' This runs one query per file. The full invoice text, before the counter is stripped,
             ' is compared with NFactura. The first matching row supplies RazonSocial; with no
             ' match it stays DBNull.
-            Dim dt2 As DataTable = New FacturaVentaCabecera().Filter(New FilterItem("NFactura", FilterOperator.Equal, dr("Factura")), , "IDFactura, RazonSocial")
-            If Not dt2 Is Nothing AndAlso dt2.Rows.Count > 0 Then
-                dr("RazonSocial") = dt2.Rows(0)("RazonSocial")
+            Dim dtFactura As DataTable = New FacturaVentaCabecera().Filter(New FilterItem("NFactura", FilterOperator.Equal, dr("Factura")), , "IDFactura, RazonSocial")
+            If Not dtFactura Is Nothing AndAlso dtFactura.Rows.Count > 0 Then
+                dr("RazonSocial") = dtFactura.Rows(0)("RazonSocial")
             End If
 
             dateFichero = New Date(fic(intFic).Substring((fic(intFic).LastIndexOf("\") + 5), 4), fic(intFic).Substring((fic(intFic).LastIndexOf("\") + 3), 2), fic(intFic).Substring((fic(intFic).LastIndexOf("\") + 1), 2))
@@ -687,9 +687,9 @@ Public Class CIFactElect
             ' Same naming rule as the signed PDFs, with the .xsig extension.
             dr("Factura") = strNominal.Substring(strNominal.IndexOf("_") + 1, strNominal.LastIndexOf("_S.") - strNominal.IndexOf("_") - 1)
             dr("NFactura") = dr("Factura")
-            Dim dt2 As DataTable = New FacturaVentaCabecera().Filter(New FilterItem("NFactura", FilterOperator.Equal, dr("Factura")), , "IDFactura, RazonSocial")
-            If Not dt2 Is Nothing AndAlso dt2.Rows.Count > 0 Then
-                dr("RazonSocial") = dt2.Rows(0)("RazonSocial")
+            Dim dtFactura As DataTable = New FacturaVentaCabecera().Filter(New FilterItem("NFactura", FilterOperator.Equal, dr("Factura")), , "IDFactura, RazonSocial")
+            If Not dtFactura Is Nothing AndAlso dtFactura.Rows.Count > 0 Then
+                dr("RazonSocial") = dtFactura.Rows(0)("RazonSocial")
             End If
 
             dateFichero = New Date(fic(intFic).Substring((fic(intFic).LastIndexOf("\") + 5), 4), fic(intFic).Substring((fic(intFic).LastIndexOf("\") + 3), 2), fic(intFic).Substring((fic(intFic).LastIndexOf("\") + 1), 2))
@@ -744,17 +744,17 @@ Public Class CIFactElect
         Dim dt As DataTable = New FacturaVentaCabecera().Filter(New IsNullFilterItem("DirecFacturaPDF", False))
         Dim drFacturaVenta, drEnviados As DataRow
         Dim dateFichero As DateTime
-        Dim dt2 As DataTable = New DataTable("FactElec")
-        dt2.Columns.Add("Factura")
-        dt2.Columns.Add("FechaCreacion", GetType(Date))
-        dt2.Columns.Add("NombreFichero")
-        dt2.Columns.Add("FicheroDirec")
-        dt2.Columns.Add("CorreoElec")
-        dt2.Columns.Add("IDFactura", GetType(Integer))
-        dt2.Columns.Add("Cliente", GetType(String))
+        Dim dtEnviados As DataTable = New DataTable("FactElec")
+        dtEnviados.Columns.Add("Factura")
+        dtEnviados.Columns.Add("FechaCreacion", GetType(Date))
+        dtEnviados.Columns.Add("NombreFichero")
+        dtEnviados.Columns.Add("FicheroDirec")
+        dtEnviados.Columns.Add("CorreoElec")
+        dtEnviados.Columns.Add("IDFactura", GetType(Integer))
+        dtEnviados.Columns.Add("Cliente", GetType(String))
 
         For Each drFacturaVenta In dt.Select()
-            drEnviados = dt2.NewRow
+            drEnviados = dtEnviados.NewRow
             drEnviados("Factura") = drFacturaVenta("NFactura")
 
             ' The stored file name must start with ddMMyyyy, as on disk. A malformed value throws
@@ -769,12 +769,12 @@ Public Class CIFactElect
             drEnviados("Cliente") = drFacturaVenta("RazonSocial")
             drEnviados("IDFactura") = drFacturaVenta("IDFactura")
 
-            dt2.Rows.Add(drEnviados)
+            dtEnviados.Rows.Add(drEnviados)
 
         Next
 
-        dt2.AcceptChanges()
-        Me.GrdEnviadosPDF.DataSource = dt2
+        dtEnviados.AcceptChanges()
+        Me.GrdEnviadosPDF.DataSource = dtEnviados
 
     End Sub
 
@@ -783,14 +783,14 @@ Public Class CIFactElect
         Dim drFacturaVenta, drEnviados As DataRow
         Dim dateFichero As DateTime
         ' This table has no IDFactura or Cliente column.
-        Dim dt2 As DataTable = New DataTable("FactElec")
-        dt2.Columns.Add("Factura")
-        dt2.Columns.Add("FechaCreacion", GetType(Date))
-        dt2.Columns.Add("NombreFichero")
-        dt2.Columns.Add("FicheroDirec")
+        Dim dtEnviados As DataTable = New DataTable("FactElec")
+        dtEnviados.Columns.Add("Factura")
+        dtEnviados.Columns.Add("FechaCreacion", GetType(Date))
+        dtEnviados.Columns.Add("NombreFichero")
+        dtEnviados.Columns.Add("FicheroDirec")
 
         For Each drFacturaVenta In dt.Select()
-            drEnviados = dt2.NewRow
+            drEnviados = dtEnviados.NewRow
             drEnviados("Factura") = drFacturaVenta("NFactura")
 
             dateFichero = New Date(CType(drFacturaVenta("DirecFacturaXML"), String).Substring((CType(drFacturaVenta("DirecFacturaXML"), String).LastIndexOf("\") + 5), 4), _
@@ -800,12 +800,12 @@ Public Class CIFactElect
 
             drEnviados("NombreFichero") = drFacturaVenta("DirecFacturaXML")
 
-            dt2.Rows.Add(drEnviados)
+            dtEnviados.Rows.Add(drEnviados)
 
         Next
 
-        dt2.AcceptChanges()
-        Me.GrdEnviadosXML.DataSource = dt2
+        dtEnviados.AcceptChanges()
+        Me.GrdEnviadosXML.DataSource = dtEnviados
 
     End Sub
 
