@@ -163,7 +163,7 @@ Partial Public Class MntoConciliacionBancaria
            AndAlso CStr(e.Row.Cells(clave).Value & String.Empty) = CStr(Me.GridMovimientos.Value(clave)) Then
             estilo = EstiloVinculado()
         End If
-        If CInt(Nz(e.Row.Cells("Contabilizado").Value, 0)) <> 0 Then
+        If CInt(Nz(e.Row.Cells("Contabilizado").Value, 0)) <> enumContabilizado.NoContabilizado Then
             If estilo Is Nothing Then estilo = New Janus.Windows.GridEX.GridEXFormatStyle
             estilo.ForeColor = System.Drawing.Color.Gray
         End If
