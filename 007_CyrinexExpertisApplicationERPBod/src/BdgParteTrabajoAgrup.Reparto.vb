@@ -36,7 +36,7 @@ Partial Public Class BdgParteTrabajoAgrup
 
     ''' <summary>A generated report (Estado not pending) is read only: header, vineyard filters, crew and its grids.</summary>
     Private Sub BloquearDatos()
-        Dim pendiente As Boolean = (Nz(CurrentRow("Estado"), 0) = 0)
+        Dim pendiente As Boolean = (Nz(CurrentRow("Estado"), 0) = ObraParteAgrupado.enumBdgEstadoParteAgrupado.Pendiente)
         Panel1.Enabled = pendiente
         pnlFiltrosFinca.Enabled = pendiente
         fraGrupoOperarios.Enabled = pendiente
