@@ -58,8 +58,8 @@ Public Class AMFE
         With Me.GridCausa
             ' Set on each focus so new causes take the failure mode selected at that moment.
             .Columns("IDModoFallo").DefaultValue = Me.GridTipoFallo.GetValue("IDModoFallo")
-            .Columns("NPR").DefaultValue = CInt(0)
-            .Columns("Ocurrencia").DefaultValue = CInt(0)
+            .Columns("NPR").DefaultValue = 0
+            .Columns("Ocurrencia").DefaultValue = 0
         End With
     End Sub
 
@@ -102,16 +102,16 @@ Public Class AMFE
     Private Sub GridControl_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridControl.GotFocus
         With Me.GridControl
             .Columns("IDModoFallo").DefaultValue = Me.GridTipoFallo.GetValue("IDModoFallo")
-            .Columns("Deteccion").DefaultValue = CInt(0)
+            .Columns("Deteccion").DefaultValue = 0
         End With
     End Sub
 
     Private Sub GridEfecto_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridEfecto.GotFocus
         With Me.GridEfecto
             .Columns("IDModoFallo").DefaultValue = Me.GridTipoFallo.GetValue("IDModoFallo")
-            .Columns("Gravedad").DefaultValue = CInt(0)
-            .Columns("Seguridad").DefaultValue = CBool(False)
-            .Columns("Significativa").DefaultValue = CBool(False)
+            .Columns("Gravedad").DefaultValue = 0
+            .Columns("Seguridad").DefaultValue = False
+            .Columns("Significativa").DefaultValue = False
         End With
     End Sub
 #End Region

@@ -166,11 +166,11 @@ Public Class MntoPac
         With GridPacAceptacion
             ' These defaults apply to new acceptance rows only; Aceptado 1 must be a value of the
             ' enumPacAceptacion list loaded in LoadEnums.
-            .Columns("Ciclo").DefaultValue = CInt(0)
-            .Columns("DefectivoInterno").DefaultValue = CInt(0)
-            .Columns("Cota").DefaultValue = CInt(0)
-            .Columns("TCambio").DefaultValue = CInt(0)
-            .Columns("Aceptado").DefaultValue = CInt(1)
+            .Columns("Ciclo").DefaultValue = 0
+            .Columns("DefectivoInterno").DefaultValue = 0
+            .Columns("Cota").DefaultValue = 0
+            .Columns("TCambio").DefaultValue = 0
+            .Columns("Aceptado").DefaultValue = 1
         End With
 
     End Sub
