@@ -395,7 +395,7 @@ Partial Public Class MntoClientes
 			' instead of overwriting the selected one.
 			.Row = -1
 
-			.SetValue("RazonSocial", CType(fwiRazonSocial.Text, String))
+			.SetValue("RazonSocial", fwiRazonSocial.Text)
 
 			' Flags the cell as edited so the new row counts as modified and is kept.
 			CType(.GetRow.Cells("RazonSocial"), Janus.Windows.GridEX.GridEXCell).DataChanged = True
@@ -407,17 +407,17 @@ Partial Public Class MntoClientes
 			.SetValue("Giro", True)
 			.SetValue("DomicilioFiscal", False)
 
-			.SetValue("CifCliente", CType(fwiCif.Text, String))
-			.SetValue("Direccion", CType(fwiDireccion.Text, String))
-			.SetValue("CodPostal", CType(FwiCodigoPostal.Text, String))
-			.SetValue("Poblacion", CType(TxtPoblacion.Text, String))
-			.SetValue("Provincia", CType(fwiProvincia.Text, String))
-			.SetValue("IdPais", CType(fwiIdPais.Text, String))
-			.SetValue("DescPais", CType(lblfwiIdPais.Text, String))
-			.SetValue("Telefono", CType(fwiTelefono.Text, String))
-			.SetValue("Fax", CType(fwiFax.Text, String))
-			.SetValue("Email", CType(FwiEmail.Text, String))
-			.SetValue("IDCAE", CType(fwiSYNOLOR.Text, String))
+			.SetValue("CifCliente", fwiCif.Text)
+			.SetValue("Direccion", fwiDireccion.Text)
+			.SetValue("CodPostal", FwiCodigoPostal.Text)
+			.SetValue("Poblacion", TxtPoblacion.Text)
+			.SetValue("Provincia", fwiProvincia.Text)
+			.SetValue("IdPais", fwiIdPais.Text)
+			.SetValue("DescPais", lblfwiIdPais.Text)
+			.SetValue("Telefono", fwiTelefono.Text)
+			.SetValue("Fax", fwiFax.Text)
+			.SetValue("Email", FwiEmail.Text)
+			.SetValue("IDCAE", fwiSYNOLOR.Text)
 			' When the grid holds no rows yet, this first address becomes the default for all
 			' three uses.
 			If .RowCount = 0 Then
