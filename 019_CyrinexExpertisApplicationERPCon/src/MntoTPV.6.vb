@@ -178,7 +178,7 @@ Partial Public Class MntoTPV
         ' Concatenating String.Empty turns a null operator into an empty string.
         Me.ulblRecurso.Text = CStr(Me.CurrentRow("IDRecurso") & String.Empty)
         If Not MyDataTPV Is Nothing AndAlso Not MyDataTPV.HeaderNewRow Is Nothing AndAlso MyDataTPV.HeaderNewRow.Rows.Count > 0 Then
-            MyDataTPV.HeaderNewRow.Rows(0)("IDRecurso") = CStr(Me.ulblRecurso.Text)
+            MyDataTPV.HeaderNewRow.Rows(0)("IDRecurso") = Me.ulblRecurso.Text
         End If
 
     End Sub
