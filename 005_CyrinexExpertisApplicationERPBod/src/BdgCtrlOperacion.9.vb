@@ -310,7 +310,7 @@ Partial Public Class BdgCtrlOperacion
     If mLote IsNot Nothing Then mdtLotes = mLote.DataTable
 
     Dim mdrs As List(Of DataRow)
-    If CBool(blnGlobal) Then
+    If blnGlobal Then
       mdrs = (From dAgrupLotes In mdtLotesMaterial Where dAgrupLotes(FieldIDLineaMaterialGlobal).Equals(IdLineaMaterial)).ToList
 
     Else
