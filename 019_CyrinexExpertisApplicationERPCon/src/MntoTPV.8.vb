@@ -333,7 +333,7 @@ Partial Public Class MntoTPV
             End If
         Next
 
-        If CType(keyData, System.Windows.Forms.Keys) = BtnCliente.Tag Then
+        If keyData = BtnCliente.Tag Then
             BtnCliente.PerformClick()
         End If
 
