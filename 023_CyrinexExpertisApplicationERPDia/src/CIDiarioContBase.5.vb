@@ -108,12 +108,12 @@ Namespace Cyrinex.Expertis.Application.ERP.DiarioContable
 
                 ' Any REG89 form already open is closed first, so the one opened next always gets
                 ' the current fiscal year in its arguments.
-                bOK = ExpertisApp.IsFormOpen(CStr("REG89"))
+                bOK = ExpertisApp.IsFormOpen("REG89")
                 If bOK Then
-                    ExpertisApp.CloseForm(CStr("REG89"))
+                    ExpertisApp.CloseForm("REG89")
                 End If
 
-                ExpertisApp.OpenForm(CStr("REG89"), Nothing, htArguments, Me)
+                ExpertisApp.OpenForm("REG89", Nothing, htArguments, Me)
 
             Else
                 ExpertisApp.GenerateMessage("El Ejercicio {0} está cerrado.", MessageBoxButtons.OK, MessageBoxIcon.Information, Quoted(mstrEjercicioActual))
