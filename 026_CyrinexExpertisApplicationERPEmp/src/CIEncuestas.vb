@@ -286,9 +286,9 @@ Public Class CIEncuestas
                     Case enumprtTipoParametro.Fecha
                         ADDNewFilter.Add(New DateFilterItem("Valor", CDate(Value)))
                     Case enumprtTipoParametro.Memo, enumprtTipoParametro.Importe, enumprtTipoParametro.Valores_Definidos
-                        ADDNewFilter.Add(New StringFilterItem("Valor", CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", Value))
                     Case enumprtTipoParametro.Texto, enumprtTipoParametro.Entidad
-                        ADDNewFilter.Add(New StringFilterItem("Valor", CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", Value))
                 End Select
             Case enumOperadores.Distinto
                 Select Case TipoCuestion
@@ -297,9 +297,9 @@ Public Class CIEncuestas
                     Case enumprtTipoParametro.Fecha
                         ADDNewFilter.Add(New DateFilterItem("Valor", FilterOperator.NotEqual, CDate(Value)))
                     Case enumprtTipoParametro.Memo, enumprtTipoParametro.Importe, enumprtTipoParametro.Valores_Definidos
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.NotEqual, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.NotEqual, Value))
                     Case enumprtTipoParametro.Texto, enumprtTipoParametro.Entidad
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.NotEqual, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.NotEqual, Value))
                 End Select
             Case enumOperadores.Mayor
                 Select Case TipoCuestion
@@ -308,9 +308,9 @@ Public Class CIEncuestas
                     Case enumprtTipoParametro.Fecha
                         ADDNewFilter.Add(New DateFilterItem("Valor", FilterOperator.Greater, CDate(Value)))
                     Case enumprtTipoParametro.Memo, enumprtTipoParametro.Importe, enumprtTipoParametro.Valores_Definidos
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Greater, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Greater, Value))
                     Case enumprtTipoParametro.Texto, enumprtTipoParametro.Entidad
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Greater, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Greater, Value))
                 End Select
             Case enumOperadores.Menor
                 Select Case TipoCuestion
@@ -319,9 +319,9 @@ Public Class CIEncuestas
                     Case enumprtTipoParametro.Fecha
                         ADDNewFilter.Add(New DateFilterItem("Valor", FilterOperator.Less, CDate(Value)))
                     Case enumprtTipoParametro.Memo, enumprtTipoParametro.Importe, enumprtTipoParametro.Valores_Definidos
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Less, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Less, Value))
                     Case enumprtTipoParametro.Texto, enumprtTipoParametro.Entidad
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Less, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.Less, Value))
                 End Select
             Case enumOperadores.MayorIgual
                 Select Case TipoCuestion
@@ -330,9 +330,9 @@ Public Class CIEncuestas
                     Case enumprtTipoParametro.Fecha
                         ADDNewFilter.Add(New DateFilterItem("Valor", FilterOperator.GreaterThanEqual, CDate(Value)))
                     Case enumprtTipoParametro.Memo, enumprtTipoParametro.Importe, enumprtTipoParametro.Valores_Definidos
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.GreaterThanEqual, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.GreaterThanEqual, Value))
                     Case enumprtTipoParametro.Texto, enumprtTipoParametro.Entidad
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.GreaterThanEqual, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.GreaterThanEqual, Value))
                 End Select
             Case enumOperadores.MenorIgual
                 Select Case TipoCuestion
@@ -341,16 +341,16 @@ Public Class CIEncuestas
                     Case enumprtTipoParametro.Fecha
                         ADDNewFilter.Add(New DateFilterItem("Valor", FilterOperator.LessThanEqual, CDate(Value)))
                     Case enumprtTipoParametro.Memo, enumprtTipoParametro.Importe, enumprtTipoParametro.Valores_Definidos
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.LessThanEqual, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.LessThanEqual, Value))
                     Case enumprtTipoParametro.Texto, enumprtTipoParametro.Entidad
-                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.LessThanEqual, CStr(Value)))
+                        ADDNewFilter.Add(New StringFilterItem("Valor", FilterOperator.LessThanEqual, Value))
                 End Select
             Case enumOperadores.Contiene
                 ' Wraps the value for a substring match: "abc" becomes "%abc%". Contiene and
                 ' NoConetiene differ only in the last flag, and neither looks at the type.
-                ADDNewFilter.Add(New LikeFilterItem("Valor", "%" & CStr(Value) & "%", True))
+                ADDNewFilter.Add(New LikeFilterItem("Valor", "%" & Value & "%", True))
             Case enumOperadores.NoConetiene
-                ADDNewFilter.Add(New LikeFilterItem("Valor", "%" & CStr(Value) & "%", False))
+                ADDNewFilter.Add(New LikeFilterItem("Valor", "%" & Value & "%", False))
 
         End Select
 
