@@ -132,7 +132,7 @@ Public Class AccionFacturaElectronicaEliminar
             pathPendientesFecha = pathFicherosPendientes & "\Pendientes\" & FacturacionElectronicaGeneral.GetYearOfDateString(CDate(f.Item("FechaFactura"))) & "\"
             fechaFactura = FacturacionElectronicaGeneral.GetFormattedDate(CDate(f.Item("FechaFactura")))
             nFacturaTrat = FacturacionElectronicaGeneral.TratarSimbolosEspeciales(CStr(f.Item("NFactura")))
-            If CBool(concatenarSerie) Then
+            If concatenarSerie Then
                 nFacturaTrat = f.Item("IDContador") & nFacturaTrat
             End If
             nombreFichero = fechaFactura & "_" & nFacturaTrat
@@ -173,7 +173,7 @@ Public Class AccionFacturaElectronicaEliminar
                 pathPendientesFecha = pathFacturaElectronica & "\Pendientes\" & Convert.ToDateTime(f.Item("FechaFactura")).Year & "\"
                 fechaFactura = FacturacionElectronicaGeneral.GetFormattedDate(CDate(f.Item("FechaFactura")))
                 nFacturaTrat = FacturacionElectronicaGeneral.TratarSimbolosEspeciales(CStr(f.Item("NFactura")))
-                If CBool(concatenarSerie) Then
+                If concatenarSerie Then
                     nFacturaTrat = f.Item("IDContador") & nFacturaTrat
                 End If
                 nombreFichero = fechaFactura & "_" & nFacturaTrat
