@@ -135,7 +135,7 @@ Public Class frmEliminacionConsolidacion
         ' Only the new-record row (Row = -1) with IDEjercicio, IDEmpresaConsolidacion and
         ' IDEjercicioConsolidacion all filled may be added. Any other case cancels the add without
         ' a message.
-        If CType(Me.jngConsolidacion, Grid).Row = -1 AndAlso Length(Me.jngConsolidacion.Value("IDEjercicio")) > 0 AndAlso Length(Me.jngConsolidacion.Value("IDEmpresaConsolidacion")) > 0 AndAlso Length(Me.jngConsolidacion.Value("IDEjercicioConsolidacion")) > 0 Then
+        If Me.jngConsolidacion.Row = -1 AndAlso Length(Me.jngConsolidacion.Value("IDEjercicio")) > 0 AndAlso Length(Me.jngConsolidacion.Value("IDEmpresaConsolidacion")) > 0 AndAlso Length(Me.jngConsolidacion.Value("IDEjercicioConsolidacion")) > 0 Then
             'Validamos no rempetir Ejercicio y Empresa
             Dim dvTmp As DataView
             Dim fltLocal As New Filter
@@ -144,7 +144,7 @@ Public Class frmEliminacionConsolidacion
             fltLocal.Add(New StringFilterItem("IDEjercicioConsolidacion", Me.jngConsolidacion.Value("IDEjercicioConsolidacion")))
             ' The duplicate check runs against the current, non-deleted rows of the grid's own
             ' table and uses all three key columns.
-            dvTmp = New DataView(DirectCast(Me.jngConsolidacion, Grid).DataSource, fltLocal.Compose(New AdoFilterComposer), String.Empty, DataViewRowState.CurrentRows)
+            dvTmp = New DataView(Me.jngConsolidacion.DataSource, fltLocal.Compose(New AdoFilterComposer), String.Empty, DataViewRowState.CurrentRows)
             If Not dvTmp Is Nothing AndAlso dvTmp.Count > 0 Then
                 blnCancel = True
                 Cyrinex.Expertis.Engine.UI.ExpertisApp.GenerateMessage("No se puede repertir la Empresa y el Ejercicio Contable.")
