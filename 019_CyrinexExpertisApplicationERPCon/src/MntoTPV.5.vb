@@ -301,10 +301,10 @@ Partial Public Class MntoTPV
         ' Offline mode is chosen by the program alias "TPVDESC".
         MyDataTPV.TPVDESCONECTADO = (Me.ProgramInfo.Alias = "TPVDESC")
         If Me.MyDataTPV.TPVDESCONECTADO = True Then
-            Dim botonpedidos As Button = CType(Me.BtnPedidos, Button)
-            Dim botonDevoluciones As Button = CType(Me.BtnDevoluciones, Button)
-            Dim botonAlmacenes As Button = CType(Me.BtnAlmacenes, Button)
-            Dim botonClientes As Button = CType(Me.BtnCliente, Button)
+            Dim botonpedidos As Button = Me.BtnPedidos
+            Dim botonDevoluciones As Button = Me.BtnDevoluciones
+            Dim botonAlmacenes As Button = Me.BtnAlmacenes
+            Dim botonClientes As Button = Me.BtnCliente
 
             ' These buttons are disabled offline and enabled again online.
             botonpedidos.Enabled = False
@@ -320,10 +320,10 @@ Partial Public Class MntoTPV
             btnLocalButton(0).Enabled = False
         Else
 
-            Dim botonpedidos As Button = CType(Me.BtnPedidos, Button)
-            Dim botonDevoluciones As Button = CType(Me.BtnDevoluciones, Button)
-            Dim botonAlmacenes As Button = CType(Me.BtnAlmacenes, Button)
-            Dim botonClientes As Button = CType(Me.BtnCliente, Button)
+            Dim botonpedidos As Button = Me.BtnPedidos
+            Dim botonDevoluciones As Button = Me.BtnDevoluciones
+            Dim botonAlmacenes As Button = Me.BtnAlmacenes
+            Dim botonClientes As Button = Me.BtnCliente
 
             botonpedidos.Enabled = True
             botonDevoluciones.Enabled = True
