@@ -600,8 +600,8 @@ Partial Public Class FossVino
     Private Sub FossVino_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
         ' The query uses the filter-frame dates, which are separate from the top panel dates used
         ' when reading files.
-        e.Filter.Add("Fecha", FilterOperator.GreaterThanOrEqual, CType(Me.clbFechaFilterDesde, CalendarBox).Text, FilterType.DateTime)
-        e.Filter.Add("Fecha", FilterOperator.LessThanOrEqual, CType(Me.clbFechaFilterHasta, CalendarBox).Text, FilterType.DateTime)
+        e.Filter.Add("Fecha", FilterOperator.GreaterThanOrEqual, Me.clbFechaFilterDesde.Text, FilterType.DateTime)
+        e.Filter.Add("Fecha", FilterOperator.LessThanOrEqual, Me.clbFechaFilterHasta.Text, FilterType.DateTime)
 
         e.Filter.Add("IDDeposito", FilterOperator.Equal, advIDDeposito.Text, FilterType.String)
         e.Filter.Add("IDArticulo", FilterOperator.Equal, advIDArticulo.Text, FilterType.String)
@@ -617,12 +617,12 @@ Partial Public Class FossVino
             e.Filter.Add("Error", FilterOperator.Equal, cbxError.Value, FilterType.Numeric)
         End If
         If Me.ChkMultiEmpresa.Checked Then
-            CType(grdVino, Grid).Columns("Empresa").Visible = True
-            CType(grdDeposito, Grid).Columns("Empresa").Visible = True
+            grdVino.Columns("Empresa").Visible = True
+            grdDeposito.Columns("Empresa").Visible = True
 
         Else
-            CType(grdVino, Grid).Columns("Empresa").Visible = False
-            CType(grdDeposito, Grid).Columns("Empresa").Visible = False
+            grdVino.Columns("Empresa").Visible = False
+            grdDeposito.Columns("Empresa").Visible = False
 
         End If
 
