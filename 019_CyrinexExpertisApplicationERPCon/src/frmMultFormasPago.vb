@@ -967,9 +967,8 @@ Public Class frmMultFormasPago
     'Llama al evento de la lista para reflejar los cambios por teclado
     Private Sub NtbEntrega_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NtbEntrega.KeyUp
 
-        ' 38 and 40 are the Up and Down key codes. Each press moves the cash row by 1, never below
-        ' 0.
-        If ((e.KeyCode = 38 OrElse e.KeyCode = 40) AndAlso (MEnTipoFP <> EnumTipoFormasPagoTPV.Tarjeta)) Then
+        ' Each press moves the cash row by 1, never below 0.
+        If ((e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down) AndAlso (MEnTipoFP <> EnumTipoFormasPagoTPV.Tarjeta)) Then
 
             Dim DrIn As DataRow()
             Dim Dte As DataTable
