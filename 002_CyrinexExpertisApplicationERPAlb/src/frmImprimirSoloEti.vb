@@ -110,7 +110,6 @@ Public Class frmImprimirSoloEti
     End Function
 
     Private Sub optEti_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optEti0.CheckedChanged, optEti1.CheckedChanged
-        'Inico #22306
         Select Case CType(sender, Control).Name
             Case Me.optEti0.Name
                 If Me.optEti0.Checked Then
@@ -120,9 +119,7 @@ Public Class frmImprimirSoloEti
                         ' Only the first row flagged as the default container type is used.
                         ' Enabling the option also resets the position to 0.
                         Dim dRow() As DataRow = MDtEtiquetas.Select("PredeterminadaContenedor=1")
-                        'Inicio #22353
                         If dRow.Length > 0 Then
-                            'Fin #22353
                             EstadoControlesEtiquetaContenedor(True, 0, dRow(0)("Informe"), dRow(0)("DescTipoEtiqueta"))
                         Else
                             ' Without a default container type, the controls stay hidden and
@@ -140,9 +137,7 @@ Public Class frmImprimirSoloEti
                 If Me.optEti1.Checked Then
                     If MDtEtiquetas IsNot Nothing Then
                         Dim dRow() As DataRow = MDtEtiquetas.Select("PredeterminadaCaja=1")
-                        'Inicio #22353
                         If dRow.Length > 0 Then
-                            'Fin #22353
                             EstadoControlesEtiquetaCaja(True, 0, dRow(0)("Informe"), dRow(0)("DescTipoEtiqueta"))
                         Else
                             EstadoControlesEtiquetaCaja(False, 0, String.Empty, String.Empty)
@@ -155,7 +150,6 @@ Public Class frmImprimirSoloEti
                     EstadoControlesEtiquetaCaja(False, 0, String.Empty, String.Empty)
                 End If
         End Select
-        'Fin #22306
     End Sub
 
     Private Function HayPacking() As Boolean

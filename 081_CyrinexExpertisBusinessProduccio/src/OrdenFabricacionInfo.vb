@@ -19,7 +19,6 @@ Public Class OrdenFabricacionInfo
     Public NOrden As String
     Public IDAlmacen As String
     'v-2017.07.04
-    '#18234#
     'Parametrización para el cálculo del valor del material terminado generado en OF
     Private ParamMaterial As BusinessEnum.enumofParametrosSalida
     Public ParamTerminado As BusinessEnum.enumofParametrosEntrada

@@ -218,7 +218,7 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
             End If
         End Sub
     End Class
-    '07/02/13 BZ#145603 Clase para la impresion del Informe Vencimientos por Alquiler
+    '07/02/13 Clase para la impresion del Informe Vencimientos por Alquiler
     <Serializable()> _
     Public Class dataInformeVtosAlquiler
         Public dtVencimientos As DataTable
@@ -245,7 +245,7 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
             Me.dtInforme = dtInforme
         End Sub
     End Class
-    '07/02/13 BZ#145603 Clase para la impresion del Informe Vencimientos por Alquiler (cde obras)
+    '07/02/13 Clase para la impresion del Informe Vencimientos por Alquiler (cde obras)
     <Serializable()> _
     Public Class dataPrefactura
         Public DescObra As String
@@ -303,7 +303,7 @@ Namespace Global.Cyrinex.Expertis.Business.Obra
         End Sub
 
     End Class
-    '07/02/13 BZ#145603 Clase para la impresion del Informe Vencimientos por Alquiler (de obras)
+    '07/02/13 Clase para la impresion del Informe Vencimientos por Alquiler (de obras)
     <Serializable()> _
     Public Class dataVencimiento
 
