@@ -9,16 +9,14 @@ namespace Excel
         /// <summary>Get: the top-left cell's alignment (null: General). Set: every cell of the block's.</summary>
         public object HorizontalAlignment
         {
-            get { object a; return hoja.Alineaciones.TryGetValue(Clave(Row, Column), out a) ? a : null; }
+            get { object a; return hoja.Alineaciones.TryGetValue(Worksheet.Clave(Row, Column), out a) ? a : null; }
             set
             {
                 for (int f = 0; f < Filas; f++)
                     for (int c = 0; c < Columnas; c++)
-                        hoja.Alineaciones[Clave(Row + f, Column + c)] = value;
+                        hoja.Alineaciones[Worksheet.Clave(Row + f, Column + c)] = value;
             }
         }
-
-        static long Clave(int fila, int columna) { return (long)fila * (Worksheet.MaxColumnas + 1) + columna; }
     }
 
     public partial class Worksheet
