@@ -473,9 +473,8 @@ Partial Public Class BdgEntrada
             If oControl.GetType.FullName = "Janus.Windows.UI.Tab.UITabPage" Then
                 For Each oControl2 As Control In oControl.Controls
                     If oControl2.GetType.FullName = "Cyrinex.Expertis.Engine.UI.Grid" Then
-                        ' Grid editing follows the flag directly, while PrvtCV1 below gets the
-                        ' opposite state.
-                        If blnEnabled Then
+                        ' The flag locks the grids as it locks the panel and PrvtCV1 below.
+                        If Not blnEnabled Then
                             CType(oControl2, Cyrinex.Expertis.Engine.UI.Grid).AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
                         Else
                             CType(oControl2, Cyrinex.Expertis.Engine.UI.Grid).AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False

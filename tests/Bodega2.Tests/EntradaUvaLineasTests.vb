@@ -30,9 +30,9 @@ Partial Public Class BodegaMaestrosTests
     End Sub
 
     ''' <summary>
-    ''' In an intake of the harvest before (its lines editable), the degree typed in the analysis grid (14)
-    ''' becomes the intake's; the analysis line keeps its variable, the deposit line whose must stands in
-    ''' D005E its deposit and quantity.
+    ''' An intake of the harvest before opens with its lines locked; once "Editar Vendimia" opens them, the
+    ''' degree typed in the analysis grid (14) becomes the intake's; the analysis line keeps its variable,
+    ''' the deposit line whose must stands in D005E its deposit and quantity.
     ''' </summary>
     <Test()> Public Sub EntradaAnteriorGradoDeLaRejillaYLineasQueQuedanFijas()
         Dim bo As New BdgEntradaDeposito
@@ -48,6 +48,8 @@ Partial Public Class BodegaMaestrosTests
             Application.DoEvents()
             Dim analisis As Grid = Pantallas.Control(Of Grid)(form, "jsgAnalisis")
             Dim fila As Integer = Pantallas.Fila(analisis, "IDVariable", "B005GRA")
+            Assert.IsFalse(EditorSeAbre(analisis, fila, "Valor"))
+            Assert.AreEqual(0, Pantallas.Accion(form, "Editar Vendimia", Function(f As Form, t As String) DialogResult.OK).Count)
             Pantallas.SinMensajes(Sub() Pantallas.Escribir(analisis, fila, "Valor", "14"))
             Assert.AreEqual(14, CDbl(Pantallas.Control(Of NumericTextBox)(form, "ntxtGradoTeorico").Text))
             Assert.IsFalse(EditorSeAbre(analisis, fila, "IDVariable"))
