@@ -65,7 +65,7 @@ Partial Class frmBorrarCosteVendimiaAgrup
         '
         'btnAceptar
         '
-        Me.btnAceptar.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnAceptar.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnAceptar.Location = New System.Drawing.Point(96, 83)
         Me.btnAceptar.Name = "btnAceptar"
         Me.btnAceptar.Size = New System.Drawing.Size(104, 40)

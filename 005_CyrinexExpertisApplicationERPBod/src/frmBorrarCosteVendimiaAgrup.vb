@@ -69,6 +69,7 @@ Public Class frmBorrarCosteVendimiaAgrup
         Else
             ' Set before Close so the caller sees the choice as confirmed.
             blnCancel = False
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
     End Sub

@@ -100,6 +100,23 @@ Partial Public Class BodegaMaestrosTests
         End Try
     End Sub
 
+    ''' <summary>"Borrar Coste Elaboración"'s dialog accepted with the 2025 harvest and no item warns and stays open.</summary>
+    <Test()> Public Sub BorrarCosteElaboracionSinArticuloNoCierraElDialogo()
+        Dim dlg As New Cyrinex.Expertis.Application.ERP.Bodega.frmBorrarCosteVendimiaAgrup
+        Dim textos As List(Of String) = Pantallas.Responder(
+            Sub()
+                dlg.Show()
+                dlg.Vendimia = 2025
+                Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(dlg, "btnAceptar").PerformClick()
+            End Sub)
+        Try
+            CollectionAssert.AreEqual(New String() {"El Artículo es obligatorio."}, textos)
+            Assert.AreNotEqual(DialogResult.OK, dlg.DialogResult)
+        Finally
+            dlg.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>E934's 2025 line of M093-ELAB ticked, "Actualizar Coste Elaboración" at 0.4: the line takes 0.4 and the 50 litres E934 holds.</summary>
     <Test()> Public Sub CosteElaboracionHistActualizaElCosteDeLaLinea()
         Dim form As CIMnto = DirectCast(Pantallas.Abrir("BDGCICOSTEELABHIST"), CIMnto)
