@@ -106,6 +106,7 @@ Public Class Lector
             End Try
             If IsNumeric(PesoString) Then
                 PesoNro = Double.Parse(PesoString)
+                If strBuffer(0) = "-"c Then PesoNro = -PesoNro
                 FormatOK = True
             End If
         End If

@@ -31,6 +31,30 @@
         Assert.AreEqual(-1, Leer("00B400000151"))
     End Sub
 
+    ''' <summary>Over TCP/IP the scale answers its sign, seven digits of weight and CR.</summary>
+    <Test()> Public Sub PorIPUnPesoNegativoConservaSuSigno()
+        Dim escucha As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        escucha.Start()
+        Dim bascula As Threading.Tasks.Task = Threading.Tasks.Task.Run(
+            Sub()
+                Using cliente As Net.Sockets.TcpClient = escucha.AcceptTcpClient()
+                    Dim respuesta() As Byte = Text.Encoding.ASCII.GetBytes("-0001250" & vbCr)
+                    cliente.GetStream().Read(New Byte(9) {}, 0, 10)
+                    cliente.GetStream().Write(respuesta, 0, respuesta.Length)
+                End Using
+            End Sub)
+        Try
+            Dim lector As New Cyrinex.Expertis.Application.ERP.BodegaBascula.Lector()
+            Cyrinex.Expertis.Application.ERP.BodegaBascula.Lector.mHostName = "127.0.0.1"
+            Cyrinex.Expertis.Application.ERP.BodegaBascula.Lector.mPort = CStr(DirectCast(escucha.LocalEndpoint, Net.IPEndPoint).Port)
+            Assert.AreEqual(-1250, lector.LeerPeso())
+            bascula.Wait()
+        Finally
+            escucha.Stop()
+            Cyrinex.Expertis.Application.ERP.BodegaBascula.Lector.mHostName = Nothing
+        End Try
+    End Sub
+
     <Test()> Public Sub SinLineaNoHayPeso()
         IO.File.Delete(mFichero)
         Assert.AreEqual(0, New Cyrinex.Expertis.Application.ERP.BodegaBascula.Lector().LeerPeso())
