@@ -40,7 +40,7 @@ Public Class ImpuestosAlcohol
 				If idAsientosEnvio Is Nothing OrElse idAsientosEnvio.Count = 0 Then Exit Function
 
 				Dim result As DataSuministroImpuestosAlcoholResultSrv
-				result = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosAlcoholResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosAlcohol, datosEnvio)
+				result = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosAlcoholResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosAlcohol, New DataAsientoEnvio(idAsientosEnvio, datosEnvio.TipoOperacion, datosEnvio.ModoTest))
 
 				If result IsNot Nothing AndAlso result.AsientosEnvio IsNot Nothing Then
 					For Each dataResultService As DataSuministroImpuestosAlcoholResult In result.AsientosEnvio

@@ -33,7 +33,7 @@ Public Class ImpuestosAlmacenes
                 ' Count is taken as a Boolean, so a block of zero ids also ends in Nothing,
                 ' not in the log gathered so far.
                 If Not idAsientos Is Nothing AndAlso idAsientos.Count Then
-                    Dim asientos As DataSuministroImpuestosAlmacenesResultSrv = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosAlmacenesResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosAlmacenes, datosEnvio)
+                    Dim asientos As DataSuministroImpuestosAlmacenesResultSrv = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosAlmacenesResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosAlmacenes, New DataAsientoEnvio(idAsientos, datosEnvio.TipoOperacion, datosEnvio.ModoTest))
 
                     If Not asientos Is Nothing AndAlso Not asientos.AsientosEnvio Is Nothing Then
                         For Each asientoEnvio As DataSuministroImpuestosAlmacenesResult In asientos.AsientosEnvio

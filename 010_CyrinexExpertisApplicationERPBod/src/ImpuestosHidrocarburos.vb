@@ -30,7 +30,7 @@ Public Class ImpuestosHidrocarburos
            ' stops here.
            If AsientosBloque Is Nothing OrElse AsientosBloque.Count = 0 Then Return Nothing
            'Obtenemos los datos de las consultas a la raiz
-           Dim result As DataSuministroImpuestosHidrocarburosResultSrv = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosHidrocarburosResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosHidrocarburos, datosEnvio)
+           Dim result As DataSuministroImpuestosHidrocarburosResultSrv = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosHidrocarburosResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosHidrocarburos, New DataAsientoEnvio(AsientosBloque, datosEnvio.TipoOperacion, datosEnvio.ModoTest))
            If Not result Is Nothing AndAlso result.AsientosEnvio IsNot Nothing Then
                For Each itemAsiento As DataSuministroImpuestosHidrocarburosResult In result.AsientosEnvio
                    'Sumamos al Log actual el devuelto

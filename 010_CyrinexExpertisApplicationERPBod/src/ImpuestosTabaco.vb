@@ -41,7 +41,7 @@ Public Class ImpuestosTabaco
                     Exit Function
                 End If
 
-                Dim oDatosEnvio As DataSuministroImpuestosTabacoResultSrv = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosTabacoResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosTabaco, datosEnvio)
+                Dim oDatosEnvio As DataSuministroImpuestosTabacoResultSrv = ExpertisApp.ExecuteTask(Of DataAsientoEnvio, DataSuministroImpuestosTabacoResultSrv)(AddressOf BdgSilicieControlEnvio.PrepararSuministroImpuestosTabaco, New DataAsientoEnvio(idSelectedAsientoSv, datosEnvio.TipoOperacion, datosEnvio.ModoTest))
 
                 If Not oDatosEnvio Is Nothing AndAlso Not oDatosEnvio.AsientosEnvio Is Nothing Then
 

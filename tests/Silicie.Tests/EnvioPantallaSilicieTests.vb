@@ -93,6 +93,22 @@
         End Try
     End Sub
 
+    ''' <summary>More entries than SIL_NUMREG go in blocks of at most that many, each entry sent once.</summary>
+    <Test()> Public Sub MasAsientosQueElMaximoSeDeclaranPorBloques()
+        Dim ids() As Guid = {SilicieTests.NuevoAsiento("A01", 10), SilicieTests.NuevoAsiento("A01", 20), SilicieTests.NuevoAsiento("A01", 30)}
+        SilicieTests.Parametro("SIL_NUMREG", "2")
+        Try
+            Dim log As LogProcess = Cyrinex.Expertis.Application.ERP.BodegaSilicie.ImpuestosAlmacenes.SuministroAsientoContable(New DataAsientoEnvio(ids, SilicieTipoOperacion.Alta, False))
+            Assert.AreEqual(0, log.Errors.Length, String.Join(" | ", log.Errors.Select(Function(e) e.MessageError)))
+            For Each id As Guid In ids
+                Dim referencia As String = CStr(SilicieTests.Asiento(id)("NumRefInterno"))
+                Assert.AreEqual(1, mAgencia.Asientos.Where(Function(x) x.NumReferenciaInterno = referencia).Count(), referencia)
+            Next
+        Finally
+            SilicieTests.Parametro("SIL_NUMREG", "100")
+        End Try
+    End Sub
+
     ''' <summary>The query of entries at the agency (BDGSILCONSASI), run on its establishment and the ledger's model, lists an entry the ledger declared.</summary>
     <Test()> Public Sub ConsultaDeAsientosDevuelveElAsientoDeclarado()
         Dim id As Guid = SilicieTests.NuevoAsiento("A01", 30)
