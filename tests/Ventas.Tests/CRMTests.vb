@@ -182,6 +182,17 @@
         Assert.AreEqual(empresa, dt.Rows(0)("IDEmpresa"))
     End Sub
 
+    <Test()> Public Sub LaFacturacionPorCuentaSumaUnClienteConApostrofoEnSuCodigo()
+        Dim cliente As String = NuevoCodigo("O'B")
+        Insertar(New Cliente(), "IDCliente", cliente, "DescCliente", "O'Brien", "IDMoneda", Moneda, "IDEmpresa", NuevaEmpresa())
+        LineaFacturaVenta(cliente, NuevoArticulo(), 1, 100)
+        Dim fGeneral As New Filter
+        fGeneral.Add(New StringFilterItem("IDCliente", cliente))
+        Dim datos As New FiltrosCIEmpresaAvanzada.dataCIFacturacionPorCuenta(fGeneral, New Filter, Nothing, Nothing)
+        Dim dt As DataTable = CType(Tarea(GetType(FiltrosCIEmpresaAvanzada), "FacturacionVentaPorCuenta", datos), DataTable)
+        Assert.AreEqual(100, dt.Rows(0)("ImporteA"))
+    End Sub
+
     Private Function ReglaDocumento(ByVal documento As String, ByVal pais As String) As BusinessData
         Dim fila As New BusinessData
         fila("CifCliente") = DBNull.Value
