@@ -292,9 +292,9 @@ Public Class CIGastosDistribucion
                 ' Nulls are dropped and duplicates removed.
                 Dim IDs As List(Of Object) = CType(Me.Grid.DataSource, DataTable).AsEnumerable().Where(Function(p) Not p.IsNull("IDFacturaAbono")). _
                                                                 Select(Function(p) p("IDFacturaAbono")).Distinct().ToList()
-                ' The list filter is added only for two or more distinct invoices. With zero
-                ' or one, the report criteria are left unchanged.
-                If IDs.Count > 1 Then
+                ' The list filter is added for one or more distinct invoices. With none, the
+                ' report criteria are left unchanged.
+                If IDs.Count > 0 Then
                     e.Filter.Add(New InListFilterItem("IDFacturaAbono", IDs.ToArray(), FilterType.Numeric))
                 End If
         End Select

@@ -129,4 +129,15 @@
         StringAssert.Contains(CStr(#6/1/2026#), doc.DataDefinition.FormulaFields("FechaDesde").Text)
     End Sub
 
+    ''' <summary>With one credited delivery listed, the commissions select its credit note's invoice alone.</summary>
+    <Test()> Public Sub GastosDistribucionConUnaSolaFacturaImprimeLasComisionesDeEsa()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIGASTDIST"), CIMnto)
+        Ayudas.Valor(form, "CmbAbonoPdte", 0)
+        Ayudas.Valor(form, "advIdAlbaranDesde", 20691)
+        Ayudas.Valor(form, "advIdAlbaranHasta", 20691)
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.IsEmpty(Ayudas.Imprimir(form, "COMISDIS"))
+        Assert.AreEqual("({COMISDIS.IDFacturaAbono} in [ 20695])", Ayudas.Documento().RecordSelectionFormula)
+    End Sub
+
 End Class
