@@ -306,10 +306,12 @@ Partial Public Class GridMnto
    End Sub
 
    Private Sub ApplySecurity()
-     ' Denied update disables commands as well as inserting. Denied insert and delete are checked
-     ' only when update is allowed.
+     ' Denied update disables editing, deleting and commands as well as inserting. Denied insert
+     ' and delete are checked only when update is allowed.
      If CInt(Me.Restriction And Cyrinex.Expertis.Engine.EntityRestriction.DenyUpdate) <> 0 Then
+       grid.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
        grid.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.False
+       grid.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
        [Search].Enabled = Janus.Windows.UI.InheritableBoolean.False
        Print.Enabled = Janus.Windows.UI.InheritableBoolean.False
        Requery.Enabled = Janus.Windows.UI.InheritableBoolean.False
