@@ -130,7 +130,7 @@ Partial Class frmDesgloseFP
         '
         'btnBorrarPago
         '
-        Me.btnBorrarPago.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnBorrarPago.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnBorrarPago.Image = CType(resources.GetObject("btnBorrarPago.Image"), System.Drawing.Image)
         Me.btnBorrarPago.ImageHorizontalAlignment = Janus.Windows.EditControls.ImageHorizontalAlignment.Near
         Me.btnBorrarPago.ImageSize = New System.Drawing.Size(25, 25)

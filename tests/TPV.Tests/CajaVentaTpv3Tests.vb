@@ -119,4 +119,19 @@
         Assert.IsTrue(form.IsDisposed OrElse Not form.Visible)
     End Sub
 
+    ''' <summary>The payments' breakdown of a sale: Borrar answered No keeps the payments and the dialog open.</summary>
+    <Test()> Public Sub BorrarLosPagosRespondiendoNoDejaAbiertoElDesglose()
+        Dim frm As New Caja.frmDesgloseFP
+        frm.SelDataTPV = New Caja.DataTPV
+        frm.SelDataTPV.IDAlbaran = 1
+        Try
+            frm.Show()
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Campo(Of System.Windows.Forms.Button)(frm, "btnBorrarPago").PerformClick(), System.Windows.Forms.DialogResult.No)
+            CollectionAssert.AreEqual({"Desea borrar los pagos realizados en este Albarán?"}, textos)
+            Assert.AreEqual(System.Windows.Forms.DialogResult.None, frm.DialogResult)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
