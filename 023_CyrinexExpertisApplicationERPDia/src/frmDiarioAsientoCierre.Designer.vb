@@ -57,7 +57,7 @@ Partial Class frmDiarioAsientoCierre
         '
         'cmbAceptar
         '
-        Me.cmbAceptar.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.cmbAceptar.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmbAceptar.Location = New System.Drawing.Point(66, 80)
         Me.cmbAceptar.Name = "cmbAceptar"
         Me.cmbAceptar.Size = New System.Drawing.Size(78, 25)

@@ -78,6 +78,7 @@ Public Class frmDiarioAsientoCierre
                             MessageBoxIcon.Information, _
                             intNApuntes)
 
+                        Me.DialogResult = DialogResult.OK
                         Me.Close()
                     End If
                 Else

@@ -112,6 +112,20 @@
         Assert.AreEqual(200, CDbl(compras("2")), 0.001)
     End Sub
 
+    ' The closing entry's dialog accepted with no entry number asks for it and stays open.
+    <Test()> Public Sub ElAsientoDeCierreSinNumeroNoCierraElDialogo()
+        Dim frm As New Cyrinex.Expertis.Application.ERP.DiarioContable.frmDiarioAsientoCierre
+        Try
+            frm.Show()
+            Pantallas.Campo(Of Control)(frm, "fwiNAsiento").Text = String.Empty
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Campo(Of System.Windows.Forms.Button)(frm, "cmbAceptar").PerformClick())
+            CollectionAssert.AreEqual({"Introduzca el número de asiento."}, textos)
+            Assert.AreEqual(DialogResult.None, frm.DialogResult)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
     ' The budget of a cost centre (MCENPR's "Presupuesto" on the administration's centre opens
     ' frmPresupuestoCentro as AbrirPresupuesto does): the purchases' account with its 100 and 200 of
     ' months 1 and 2 and their total, production's 50 left out.
