@@ -53,8 +53,9 @@ Public Class MntoPresupuestoBase
             Me.UiCommandManager1.Commands("FindText").Visible = Janus.Windows.UI.InheritableBoolean.False
             Me.UiCommandManager1.Commands("Find").Visible = Janus.Windows.UI.InheritableBoolean.False
             Me.UiCommandManager1.Commands("Search").Visible = Janus.Windows.UI.InheritableBoolean.False
-            ' Fills in the year only when one was set before loading. Appending "" lets a Nothing
-            ' value count as length 0.
+            ' Fills in the year only when the budget screen that opened this one passed it in
+            ' Params. Appending "" lets a Nothing value count as length 0.
+            Me.mstrIDEjercicio = Me.Params
             If Len(Me.mstrIDEjercicio + "") > 0 Then
                 Me.FwiEjercicio.Text = Me.mstrIDEjercicio
             End If
@@ -94,7 +95,7 @@ Public Class MntoPresupuestoBase
         ' registered under its code and closes this one.
         If mintTipoPresupuesto <> Business.BusinessEnum.enumTipoPresup.PresupAgr Then
             mstrIDEjercicio = Me.FwiEjercicio.Text
-            Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm(MNTO_PRESUPUESTO_AGRUPACION, Nothing, Nothing, Nothing)
+            Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm(MNTO_PRESUPUESTO_AGRUPACION, Nothing, mstrIDEjercicio, Nothing)
             Me.Close()
         End If
     End Sub
@@ -102,7 +103,7 @@ Public Class MntoPresupuestoBase
     Private Sub PresupuestoCentro_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles PresupuestoCentro.Click
         If mintTipoPresupuesto <> Business.BusinessEnum.enumTipoPresup.PresupCen Then
             mstrIDEjercicio = Me.FwiEjercicio.Text
-            Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm(MNTO_PRESUPUESTO_CENTRO, Nothing, Nothing, Nothing)
+            Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm(MNTO_PRESUPUESTO_CENTRO, Nothing, mstrIDEjercicio, Nothing)
             Me.Close()
         End If
     End Sub
@@ -110,7 +111,7 @@ Public Class MntoPresupuestoBase
     Private Sub PresupuestoCuenta_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles PresupuestoCuenta.Click
         If mintTipoPresupuesto <> Business.BusinessEnum.enumTipoPresup.PresupCta Then
             mstrIDEjercicio = Me.FwiEjercicio.Text
-            Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm(MNTO_PRESUPUESTO_CUENTA, Nothing, Nothing, Nothing)
+            Cyrinex.Expertis.Engine.UI.ExpertisApp.OpenForm(MNTO_PRESUPUESTO_CUENTA, Nothing, mstrIDEjercicio, Nothing)
             Me.Close()
         End If
     End Sub

@@ -112,6 +112,15 @@
         Assert.AreEqual(200, CDbl(compras("2")), 0.001)
     End Sub
 
+    ' MPRC's budgets by centre command with the year typed: MCENPR opens on that year.
+    <Test()> Public Sub ElCambioDeTipoDePresupuestoLlevaElEjercicio()
+        Dim form As Form = Pantallas.Abrir("MPRC")
+        Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "FwiEjercicio").Text = Ejercicio
+        Pantallas.SinMensajes(Sub() Pantallas.Comando(form, "PresupuestoCentro"))
+        Dim centro As Cyrinex.Expertis.Engine.UI.FormBase = Pantallas.Abierto(Of Cyrinex.Expertis.Engine.UI.FormBase)("MCENPR")
+        Assert.AreEqual(Ejercicio, Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(centro, "FwiEjercicio").Text)
+    End Sub
+
     ' The closing entry's dialog accepted with no entry number asks for it and stays open.
     <Test()> Public Sub ElAsientoDeCierreSinNumeroNoCierraElDialogo()
         Dim frm As New Cyrinex.Expertis.Application.ERP.DiarioContable.frmDiarioAsientoCierre
