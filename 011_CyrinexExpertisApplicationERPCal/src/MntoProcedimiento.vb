@@ -53,8 +53,9 @@ Public Class MntoProcedimiento
     End Sub
 
     Private Sub CmdPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdPath.Click
-        ' A cancelled dialog returns an empty string, which replaces the current file path.
-        Me.TxtArchivo.Text = AbrirExplorador()
+        ' A cancelled dialog returns an empty string, which leaves the current file path.
+        Dim strRuta As String = AbrirExplorador()
+        If Length(strRuta) > 0 Then Me.TxtArchivo.Text = strRuta
     End Sub
 
     Private Sub GridRevision_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridRevision.Click

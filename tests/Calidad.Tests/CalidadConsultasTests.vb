@@ -186,6 +186,22 @@ Partial Public Class CalidadPantallasTests
         End Try
     End Sub
 
+    ''' <summary>The procedure's document browsed for and the file dialog cancelled: the document typed stays.</summary>
+    <Test()> Public Sub MntoProcedimientoConservaElDocumentoAlCancelarElExamen()
+        Dim form As SimpleMnto = DirectCast(Abrir("MPROCEDIMIENTO"), SimpleMnto)
+        Contestador.Stop()
+        Try
+            form.NavigateToPrimaryKey(New Object() {"PC-01"})
+            Application.DoEvents()
+            Control(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "TxtArchivo").Text = "compras.pdf"
+            Pantallas.Responder(Sub() Control(Of System.Windows.Forms.Button)(form, "CmdPath").PerformClick(), DialogResult.Cancel)
+            Assert.AreEqual("compras.pdf", Control(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "TxtArchivo").Text)
+        Finally
+            Contestador.Start()
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
 End Class
 
 ' The articles' FMEA.
