@@ -157,7 +157,7 @@ Public Class dataCIFacturacionPorCuenta
             Dim dtAux As DataTable = ProcessServer.ExecuteTask(Of Filter, DataTable)(AddressOf EstructuraFacturacionVentaPorCuenta, data.fGeneral, services)
             If dt.Rows.Count > 0 Then
                 For Each dr As DataRow In dtAux.Select
-                    dr("ImporteA") = Nz(dt.Compute("SUM(ImporteA)", "IDCliente ='" & (dr("IDCliente") & String.Empty).Replace("'", "''") & "'"), 0)
+                    dr("ImporteA") = Nz(dt.Compute("SUM(ImporteA)", New StringFilterItem("IDCliente", dr("IDCliente")).Compose(New AdoFilterComposer)), 0)
                     data.ImporteA = CDbl(dr("ImporteA"))
                     If Not ProcessServer.ExecuteTask(Of dataCIFacturacionPorCuenta, Boolean)(AddressOf CumpleCriterios, data, services) Then
                         dr.Delete()
