@@ -102,14 +102,16 @@ Public Class CIOTCierre
     End Sub
 
     Protected Overridable Sub CIOTCierre_SetReportSelectionCriteria(ByVal sender As Object, ByVal e As Expertis.Engine.UI.ReportSelectionCriteriaEventArgs) Handles Me.SetReportSelectionCriteria
-        ' The report gets one IDOT condition per ticked order. With nothing ticked, no IDOT
-        ' condition is added.
+        ' The report gets one IDOT condition per ticked order, joined with Or, so it selects
+        ' every ticked order. With nothing ticked, no IDOT condition is added.
         Dim selecteditems As Boolean = ExistenLineasSeleccionadas(Me.Grid)
         If selecteditems Then
             Dim dr As DataRow
+            Dim fOT As New Filter(FilterUnionOperator.Or)
             For Each dr In Me.Grid.CheckedRecords.Rows
-                e.Filter.Add("IDOT", FilterOperator.Equal, dr("IDOT"))
+                fOT.Add("IDOT", FilterOperator.Equal, dr("IDOT"))
             Next
+            e.Filter.Add(fOT)
         End If
     End Sub
 End Class

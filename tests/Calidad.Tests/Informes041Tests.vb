@@ -39,6 +39,22 @@
         End Try
     End Sub
 
+    ''' <summary>The closing query prints the order sheet of each ticked order, two ticked giving both.</summary>
+    <Test()> Public Sub CierreDeOTsImprimeLasMarcadas()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CIOTCIERRE"), CIMnto)
+        Try
+            form.Execute()
+            Ayudas.Marcar(form, "NROT", "OT000410")
+            Ayudas.Marcar(form, "NROT", "OT000412")
+            ' No report is linked to the screen in the seed: the order sheet runs as its print command runs a linked one.
+            Dim cmd As New Janus.Windows.UI.CommandBars.UICommand("LSTMNTOOT") With {.Tag = ExpertisApp.GetUserReport("LSTMNTOOT")}
+            Ayudas.SinMensajes(Sub() GetType(CIMntoBase).GetMethod("OpenReport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {cmd, New Janus.Windows.UI.CommandBars.CommandEventArgs(cmd)}))
+            Assert.AreEqual("(({LSTMNTOOT.IDOT} =  410001 or {LSTMNTOOT.IDOT} =  410041))", Ayudas.Documento().RecordSelectionFormula)
+        Finally
+            Ayudas.Cerrar()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The period's expenses (per order, per asset): the rows the query shows, between its control dates
     ''' (079's seeded work order OT-P079, of no asset, is one order and one asset more).
