@@ -225,7 +225,7 @@ Partial Public Class ServiciosSII
                         ' response is typed Object, so this property is resolved at run time.
                         ' A response object without IndicadorPaginacion throws here.
                         If response.IndicadorPaginacion = Business.SII.CobrosEmitidos.IndicadorPaginacionType.S Then
-                            ClavePaginacion = 1000
+                            ClavePaginacion = response.ClavePaginacion
                         End If
 
                         Dim modelo As Object = Controlador.ConvertirRespuesta(response, GetType(Business.SII.CobrosEmitidos.RespuestaConsultaCobrosType))

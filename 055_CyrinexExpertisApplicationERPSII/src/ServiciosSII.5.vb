@@ -29,6 +29,7 @@ Partial Public Class ServiciosSII
                 While Primera OrElse ClavePaginacion <> 0
                     If ClavePaginacion <> 0 Then
                         DataConsultaSIIResult.Pagos.FiltroConsultaPagos.ClavePaginacion = ClavePaginacion
+                        DataConsultaSIIResult.Pagos.FiltroConsultaPagos.ClavePaginacionSpecified = True
                         ClavePaginacion = 0
                     End If
                     Primera = False
@@ -79,7 +80,7 @@ Partial Public Class ServiciosSII
                         Dim DataGrabarFicheroRespuesta As New General.DataGrabarFichero(RespuestaMensaje, enumSIIServicios.PagosRecibidos, enumSIITipoOperacion.Consultar, True, DataGrabarFicheroResult.RutaFicheroProcesado)
                         Dim DataGrabarFicheroRespuestaResult As General.DataGrabarFicheroResult = General.GrabarFichero(DataGrabarFicheroRespuesta)
                         If RespuestaMensaje.IndicadorPaginacion = PagosRecibidos.IndicadorPaginacionType.S Then
-                            ClavePaginacion = 1000
+                            ClavePaginacion = RespuestaMensaje.ClavePaginacion
                         End If
                         'Tratamos la respuest
                         Dim ConvertidoRespuesta As Object = Controlador.ConvertirRespuesta(RespuestaMensaje, GetType(PagosRecibidos.RespuestaConsultaPagosType))

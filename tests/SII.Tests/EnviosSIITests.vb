@@ -373,4 +373,46 @@ Imports Cyrinex.Expertis.Application.ERP.SII
         Assert.AreEqual(26, CDbl(fila("CuotaRepercutida")))
     End Sub
 
+    <Test()> Public Sub LaConsultaDePagosPideLaPaginaSiguienteConLaClaveQueDaLaRespuesta()
+        ' CIConsultasSII's payments query (ServiciosSII.ConsultaPagosRecibidos) of an invoice whose payments the agency
+        ' answers in pages: the first says more follow and gives the key of the next, which the next request carries;
+        ' the page of that key is the last. (This agency answers the first page to a request without that key, and
+        ' stops paging at the fifth request.)
+        Dim claves As New List(Of String)
+        Dim pagos As New Net.HttpListener()
+        pagos.Prefixes.Add("http://localhost:8084/sii/fact/ws/SuministroPagosRecibidas/")
+        pagos.Start()
+        Dim hilo As New Threading.Thread(
+            Sub()
+                Try
+                    Do
+                        Dim ctx As Net.HttpListenerContext = pagos.GetContext()
+                        Dim clave As String = Text.RegularExpressions.Regex.Match(New IO.StreamReader(ctx.Request.InputStream).ReadToEnd(), "ClavePaginacion>([^<]*)<").Groups(1).Value
+                        claves.Add(clave)
+                        Dim r As New PagosRecibidos.RespuestaConsultaPagosType With {.ResultadoConsulta = PagosRecibidos.ResultadoConsultaType.SinDatos, .ClavePaginacion = 7, .ClavePaginacionSpecified = True,
+                            .IndicadorPaginacion = If(clave = "7" OrElse claves.Count = 5, PagosRecibidos.IndicadorPaginacionType.N, PagosRecibidos.IndicadorPaginacionType.S)}
+                        Dim texto As New IO.StringWriter()
+                        Using w As Xml.XmlWriter = Xml.XmlWriter.Create(texto, New Xml.XmlWriterSettings With {.OmitXmlDeclaration = True})
+                            Call New Xml.Serialization.XmlSerializer(r.GetType(), New Xml.Serialization.XmlRootAttribute("RespuestaConsultaPagos") With {
+                                .Namespace = "https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/RespuestaConsultaLR.xsd"}).Serialize(w, r)
+                        End Using
+                        Dim b As Byte() = Text.Encoding.UTF8.GetBytes("<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body>" & texto.ToString() & "</soap:Body></soap:Envelope>")
+                        ctx.Response.ContentType = "text/xml; charset=utf-8"
+                        ctx.Response.OutputStream.Write(b, 0, b.Length)
+                        ctx.Response.Close()
+                    Loop
+                Catch ex As Exception When TypeOf ex Is Net.HttpListenerException OrElse TypeOf ex Is ObjectDisposedException
+                End Try
+            End Sub)
+        hilo.IsBackground = True
+        hilo.Start()
+        Try
+            Dim factura As New DataIDFacturas With {.IDEmisorFactura = "B12345678", .NumSerieFacturaEmisor = "P-R1", .FechaExpedicionFacturaEmisor = New Date(2026, 2, 10)}
+            Servicios().ConsultaPagosRecibidos({factura}, Nothing)
+        Finally
+            pagos.Close()
+        End Try
+        CollectionAssert.AreEqual({"", "7"}, claves)
+    End Sub
+
 End Class
