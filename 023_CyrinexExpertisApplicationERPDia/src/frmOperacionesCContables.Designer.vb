@@ -48,7 +48,7 @@ Partial Class frmOperacionesCContables
         '
         'cmdAceptar
         '
-        Me.cmdAceptar.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.cmdAceptar.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdAceptar.Location = New System.Drawing.Point(256, 105)
         Me.cmdAceptar.Name = "cmdAceptar"
         Me.cmdAceptar.Size = New System.Drawing.Size(81, 27)

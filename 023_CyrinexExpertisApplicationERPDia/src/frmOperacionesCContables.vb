@@ -215,6 +215,7 @@ Public Class frmOperacionesCContables
                 ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Me.Cursor = Cursors.Default
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
 
@@ -243,6 +244,7 @@ Public Class frmOperacionesCContables
                         ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                     Me.Cursor = Cursors.Default
+                    Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
 
                 Else
@@ -275,6 +277,7 @@ Public Class frmOperacionesCContables
                 ExpertisApp.GenerateMessage("Proceso finalizado correctamente.", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Me.Cursor = Cursors.Default
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
 

@@ -135,6 +135,21 @@
         End Try
     End Sub
 
+    ' MPRC's dialog for adding budget accounts accepted with no account warns and stays open.
+    <Test()> Public Sub LaAltaDeCuentasSinCuentaNoCierraElDialogo()
+        Dim frm As New Cyrinex.Expertis.Application.ERP.DiarioContable.frmOperacionesCContables
+        frm.OperacionCContable = Cyrinex.Expertis.Application.ERP.DiarioContable.frmOperacionesCContables.enumTipoOperacion.Alta
+        frm.Ejercicio = Ejercicio
+        Try
+            frm.Show()
+            Dim textos As List(Of String) = Pantallas.Responder(Sub() Pantallas.Campo(Of System.Windows.Forms.Button)(frm, "cmdAceptar").PerformClick())
+            CollectionAssert.AreEqual({"Debe introducir al menos una Cuenta."}, textos)
+            Assert.AreEqual(DialogResult.None, frm.DialogResult)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
     ' The budget of a cost centre (MCENPR's "Presupuesto" on the administration's centre opens
     ' frmPresupuestoCentro as AbrirPresupuesto does): the purchases' account with its 100 and 200 of
     ' months 1 and 2 and their total, production's 50 left out.
