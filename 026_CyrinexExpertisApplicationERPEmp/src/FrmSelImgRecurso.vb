@@ -82,15 +82,20 @@ Public Class FrmSelImgRecurso
             ' Always stored as JPEG, whatever format the picked file had.
             PicFondo.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
             Dim oRow As DataRow
-            oRow = MDtSource.NewRow
-            oRow("Entidad") = "Recurso"
-            oRow("Clave") = MIDRecurso
+            ' A resource that already has a photo gets it replaced; only one without gets a new row.
+            If MDtSource.Rows.Count = 0 Then
+                oRow = MDtSource.NewRow
+                oRow("Entidad") = "Recurso"
+                oRow("Clave") = MIDRecurso
+                MDtSource.Rows.Add(oRow)
+            Else
+                oRow = MDtSource.Rows(0)
+            End If
             oRow("Foto") = ms.ToArray()
-            MDtSource.Rows.Add(oRow)
             ms.Close()
             Dim bfoto As New EntidadFoto
             bfoto.Update(MDtSource)
-            ' Marks the added row Unchanged once Update has run.
+            ' Marks the saved row Unchanged once Update has run.
             MDtSource.AcceptChanges()
             GenerateMessage("Imagen guardada con exito.", MessageBoxButtons.OK, MessageBoxIcon.Information)
             MBlnCambio = True

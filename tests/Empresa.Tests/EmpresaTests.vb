@@ -100,4 +100,26 @@
             Pantallas.Cerrar()
         End Try
     End Sub
+    ' A resource's photo saved twice from its "Imagen" dialog (FrmSelImgRecurso): one row of
+    ' tbEntidadFoto for the resource, holding the second picture.
+    <Test()> Public Sub LaImagenDeUnRecursoSeSustituyeAlGuardarOtra()
+        DialogosEmpresa.Limpiar(DialogResult.Yes)
+        Try
+            For Each ancho As Integer In {4, 8}
+                Dim dlg As New Cyrinex.Expertis.Application.ERP.Empresa.FrmSelImgRecurso
+                dlg.IDRecurso = "RECFOTO"
+                dlg.Show()
+                Pantallas.Campo(Of PictureBox)(dlg, "PicFondo").Image = New Drawing.Bitmap(ancho, ancho)
+                Dim guardar As Cyrinex.Expertis.Engine.UI.Button = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.Button)(dlg, "BtnGuardar")
+                guardar.Enabled = True
+                guardar.PerformClick()
+                dlg.Close()
+            Next
+        Finally
+            DialogosEmpresa.Limpiar()
+        End Try
+        Dim fotos As DataTable = New Cyrinex.Expertis.Business.General.EntidadFoto().Filter(New FilterItem("Clave", "RECFOTO"))
+        Assert.AreEqual(1, fotos.Rows.Count)
+        Assert.AreEqual(8, Drawing.Image.FromStream(New IO.MemoryStream(CType(fotos.Rows(0)("Foto"), Byte()))).Width)
+    End Sub
 End Class
