@@ -10,15 +10,15 @@ Public Class OP
     Private Const cintSegundosDia As Integer = 86400
 
     ''' <summary>
-    ''' The item type depends on the row's columns. Without IdOrden or IDLineaPedido, the only slot
-    ''' stays Nothing.
+    ''' The item type depends on the row's columns. An order line runs up to its delivery date, as
+    ''' frmVisor places it. Without IdOrden or IDLineaPedido, the only slot stays Nothing.
     ''' </summary>
     Public Sub New(ByVal rwOP As DataRow)
         ReDim MyItems(0)
         If rwOP.Table.Columns.Contains("IdOrden") Then
             MyItems(MyItems.Length - 1) = New OPItem(rwOP)
         ElseIf rwOP.Table.Columns.Contains("IDLineaPedido") Then
-            MyItems(MyItems.Length - 1) = New PedidoOpItem(StartDate, EndDate, rwOP)
+            MyItems(MyItems.Length - 1) = New PedidoOpItem(Date.MinValue, CDate(rwOP(PedidoOpItem.colFechaEntrega)), rwOP)
         End If
     End Sub
 
