@@ -218,16 +218,15 @@ Public Class MntoBonosTrabajoSemana
 #Region "Semana"
     ''' <summary>
     ''' Returns the Monday of the given week. It adds (weekNumber - 1) weeks to January 1, then
-    ''' shifts by 1 - DayOfWeek days. If January 1 is a Wednesday (DayOfWeek 3), week 1 moves back
-    ''' two days to the Monday of the previous year. A Sunday (DayOfWeek 0) moves forward one day
-    ''' instead.
+    ''' moves back to that week's Monday. If January 1 is a Wednesday (DayOfWeek 3), week 1 moves
+    ''' back two days to the Monday of the previous year; a Sunday (DayOfWeek 0) moves back six.
     ''' </summary>
     Public Function GetFirstDayOfWeek(ByVal weekNumber As Integer, ByVal year As Integer) As Date
 
         Dim FirstOfYear As New Date(year, 1, 1)
         'Calculate the DateTime for the first day of the desired week number by adding the weeknumber minus 1 multiplied by 7 to the datetime representing January first of the desired year.
         Dim utcFirstDay As Date = DateAdd(DateInterval.WeekOfYear, weekNumber - 1, FirstOfYear)
-        Return DateAdd(DateInterval.Day, -utcFirstDay.DayOfWeek + 1, utcFirstDay)
+        Return DateAdd(DateInterval.Day, -((utcFirstDay.DayOfWeek + 6) Mod 7), utcFirstDay)
     End Function
 
     Protected Overridable Function GetWeekFromDate(ByVal fecha As Date) As Integer

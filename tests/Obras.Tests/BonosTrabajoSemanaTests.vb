@@ -83,6 +83,19 @@
         End Try
     End Sub
 
+    ''' <summary>In a year that begins on a Sunday (2023) week 10 is the one from Monday 27 February, as the combo counts it.</summary>
+    <Test()> Public Sub UnAnoQueEmpiezaEnDomingoMuestraLaSemanaElegida()
+        Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = AbrirSemana()
+        Try
+            Expertis.ScreenSupport.Pantallas.Responder(Sub() form.cmbAno.Value = 2023)
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() form.cmbSemana.Value = 10)
+            Dim lunes As String = WeekdayName(1, False, FirstDayOfWeek.Monday)
+            Assert.AreEqual(lunes & System.Environment.NewLine & "27", form.grdBonos.RootTable.ColumnSets(lunes).Caption)
+        Finally
+            Expertis.ScreenSupport.ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>A day whose hours are set to zero loses its labour line; the other days keep theirs.</summary>
     <Test()> Public Sub UnDiaACeroBorraSuLinea()
         Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = AbrirSemana()
