@@ -363,14 +363,14 @@ Public Class MntoBonosTrabajoSemana
                         If day = 8 Then
                             nombreDia = "Total"
                             clave = nombreDia & dtHoraOperario("IDHora")
-                            ' The week total is filtered by hour type, work code and task number
-                            ' only, not by date or project.
-                            registroBono(clave) = Me.GetSumaBonosSemana(dtPartesSemana, dtHoraOperario("IDHora"), codTrabajo, nTarea)
+                            ' The week total is filtered by project, hour type, work code and
+                            ' task number, not by date.
+                            registroBono(clave) = Me.GetSumaBonosSemana(dtPartesSemana, dtHoraOperario("IDHora"), codTrabajo, nTarea, drRegistro("IDObra"))
                         Else
                             nombreDia = WeekdayName(day, False, FirstDayOfWeek.Monday)
                             dia = Me.fechaInicio.AddDays(day - 1)
                             clave = nombreDia & dtHoraOperario("IDHora")
-                            registroBono(clave) = Me.GetSumaBonosDia(dtPartesSemana, dtHoraOperario("IDHora"), dia, codTrabajo, nTarea)
+                            registroBono(clave) = Me.GetSumaBonosDia(dtPartesSemana, dtHoraOperario("IDHora"), dia, codTrabajo, nTarea, drRegistro("IDObra"))
                         End If
                     Next
                 Next
@@ -412,29 +412,30 @@ Public Class MntoBonosTrabajoSemana
     ''' <param name="fecha"></param>
     ''' <param name="NTarea"></param>
     ''' <param name="CodTrabajo"></param>
+    ''' <param name="IDObra"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Protected Overridable Function GetSumaBonosDia(ByVal registrosBonos As DataTable, ByVal tipoHora As String, ByVal fecha As Date, ByVal CodTrabajo As String, ByVal NTarea As String) As Double
+    Protected Overridable Function GetSumaBonosDia(ByVal registrosBonos As DataTable, ByVal tipoHora As String, ByVal fecha As Date, ByVal CodTrabajo As String, ByVal NTarea As String, ByVal IDObra As Integer) As Double
         ' Same four-way match as GetRowBono. FechaInicio must equal the day exactly, at midnight,
         ' to be counted. CDbl requires a non-null Horas on every matched row. With no matches, Sum
         ' returns 0.
         If Length(CodTrabajo) > 0 AndAlso Length(NTarea) > 0 Then
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
                                                   Not dr.IsNull("CodTrabajo") AndAlso dr("CodTrabajo") = CodTrabajo AndAlso
                                                   Not dr.IsNull("NTarea") AndAlso dr("NTarea") = NTarea
                                             ).Sum(Function(dr) CDbl(dr("Horas")))
         ElseIf Length(NTarea) > 0 Then
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
                                                   dr.IsNull("CodTrabajo") AndAlso
                                                   Not dr.IsNull("NTarea") AndAlso dr("NTarea") = NTarea
                                                   ).Sum(Function(dr) CDbl(dr("Horas")))
         ElseIf Length(CodTrabajo) > 0 Then
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
                                                   Not dr.IsNull("CodTrabajo") AndAlso dr("CodTrabajo") = CodTrabajo AndAlso
                                                   dr.IsNull("NTarea")
                                                   ).Sum(Function(dr) CDbl(dr("Horas")))
         Else
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso dr("FechaInicio") = fecha AndAlso
                                                   dr.IsNull("CodTrabajo") AndAlso dr.IsNull("NTarea")
                                                   ).Sum(Function(dr) CDbl(dr("Horas")))
         End If
@@ -447,26 +448,27 @@ Public Class MntoBonosTrabajoSemana
     ''' <param name="tipoHora"></param>
     ''' <param name="CodTrabajo"></param>
     ''' <param name="NTarea"></param>
+    ''' <param name="IDObra"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Protected Overridable Function GetSumaBonosSemana(ByVal registrosBonos As DataTable, ByVal tipoHora As String, ByVal CodTrabajo As String, ByVal NTarea As String) As Double
+    Protected Overridable Function GetSumaBonosSemana(ByVal registrosBonos As DataTable, ByVal tipoHora As String, ByVal CodTrabajo As String, ByVal NTarea As String, ByVal IDObra As Integer) As Double
         If Length(CodTrabajo) > 0 AndAlso Length(NTarea) > 0 Then
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso
                                                   Not dr.IsNull("CodTrabajo") AndAlso dr("CodTrabajo") = CodTrabajo AndAlso
                                                   Not dr.IsNull("NTarea") AndAlso dr("NTarea") = NTarea
                                             ).Sum(Function(dr) CDbl(dr("Horas")))
         ElseIf Length(NTarea) > 0 Then
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso
                                                     dr.IsNull("CodTrabajo") AndAlso
                                                     Not dr.IsNull("NTarea") AndAlso dr("NTarea") = NTarea
                                                     ).Sum(Function(dr) CDbl(dr("Horas")))
         ElseIf Length(CodTrabajo) > 0 Then
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso
                                                     Not dr.IsNull("CodTrabajo") AndAlso dr("CodTrabajo") = CodTrabajo AndAlso
                                                     dr.IsNull("NTarea")
                                                   ).Sum(Function(dr) CDbl(dr("Horas")))
         Else
-            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDHora") = tipoHora AndAlso
+            Return registrosBonos.AsEnumerable().Where(Function(dr) dr("IDObra") = IDObra AndAlso dr("IDHora") = tipoHora AndAlso
                                                   dr.IsNull("CodTrabajo") AndAlso dr.IsNull("NTarea")
                                                   ).Sum(Function(dr) CDbl(dr("Horas")))
         End If

@@ -96,6 +96,29 @@
         End Try
     End Sub
 
+    ''' <summary>Hours booked on two projects alone (no job, no task) the same day show each on its own project's row.</summary>
+    <Test()> Public Sub DosObrasSinTrabajoMuestranCadaUnaSusHoras()
+        Dim obraA As Integer = Datos.Obra(), obraB As Integer = Datos.Obra()
+        Fila(New ObraMODControl(), "IDLineaMODControl", NuevoID(), "IDObra", obraA, "IDOperario", IDOperario, "IDHora", "N", "FechaInicio", #3/18/2024#, "HorasRealMod", 3)
+        Fila(New ObraMODControl(), "IDLineaMODControl", NuevoID(), "IDObra", obraB, "IDOperario", IDOperario, "IDHora", "N", "FechaInicio", #3/18/2024#, "HorasRealMod", 5)
+        Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = AbrirSemana()
+        Try
+            Expertis.ScreenSupport.Pantallas.SinMensajes(Sub() form.cmbSemana.Value = 12)
+            Dim dr As DataRow = DirectCast(form.grdBonos.DataSource, DataTable).Select("IDObra = '" & obraA & "'")(0)
+            Assert.AreEqual(3, CDbl(dr(Columna(1, "N"))))
+            Assert.AreEqual(3, CDbl(dr("TotalN")))
+        Finally
+            ' Straight from the table: the new projects have no resource row for the delete rules to update.
+            Dim dt As DataTable = Lineas(#3/18/2024#)
+            For Each r As DataRow In dt.Rows : r.Delete() : Next
+            dt.TableName = New ObraMODControl().Entity
+            Using TestSession.EnterCall()
+                BusinessHelper.UpdateTable(dt)
+            End Using
+            Expertis.ScreenSupport.ShellSession.CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>A day whose hours are set to zero loses its labour line; the other days keep theirs.</summary>
     <Test()> Public Sub UnDiaACeroBorraSuLinea()
         Dim form As Cyrinex.Expertis.Application.ERP.Obras.MntoBonosTrabajoSemana = AbrirSemana()
