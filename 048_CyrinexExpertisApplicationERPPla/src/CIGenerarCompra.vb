@@ -814,7 +814,7 @@ Public Class CIGenerarCompra
                     If BlnFechaTopeRespVacia Then
                         ExpertisApp.GenerateMessage("Debe introducir una Fecha")
                         Return False
-                    ElseIf BlnFechaEntVacia AndAlso BlnOK Then
+                    ElseIf BlnFechaEntVacia Then
                         BlnOK = ExpertisApp.GenerateMessage("Los registros seleccionados que no tengan Fecha de Entrega no entraran en el proceso de generación de Solicitudes de Compra. ¿Desea continuar.?", MessageBoxButtons.YesNo) = DialogResult.Yes
                         If BlnOK Then Return True Else Return False
                     End If
