@@ -18,14 +18,14 @@ Public Class MntoAptitud
 #End Region
 
     ''' <summary>
-    ''' Cancels editing of the code cell when the current row is -1 and the code already holds a
-    ''' value. Other cells and rows stay editable.
+    ''' Cancels editing of the code cell when the current row is a saved one (not the new-record
+    ''' row, -1) and the code already holds a value. Other cells and rows stay editable.
     ''' </summary>
     Private Sub Grid_EditingCell(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.EditingCellEventArgs) Handles Grid.EditingCell
         With Grid
             Select Case e.Column.Key.ToUpper
                 Case "IDAptitud".ToUpper
-                    e.Cancel = .Row = -1 And Length(.Value(e.Column.Key)) > 0
+                    e.Cancel = .Row <> -1 And Length(.Value(e.Column.Key)) > 0
             End Select
         End With
     End Sub

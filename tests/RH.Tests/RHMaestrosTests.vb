@@ -37,4 +37,28 @@
         End Try
     End Sub
 
+    ''' <summary>The code of a saved row is the record's key: its cell does not open for editing.</summary>
+    <TestCase("MNTOGRUPOFORMACION", "IdGrupoFormacion", "DescGrupoFormacion")>
+    <TestCase("MNTOAPTITUD", "IDAptitud", "DescAptitud")>
+    <TestCase("MNTOMODALIDADFORMACION", "IDModalidad", "DescModalidad")>
+    Public Sub ElCodigoDeUnaFilaGuardadaNoSeEdita(ByVal [alias] As String, ByVal clave As String, ByVal descripcion As String)
+        Dim form As GridMnto = DirectCast(ShellSession.OpenProgram([alias]), GridMnto)
+        Dim bo As BusinessHelper = BusinessHelper.CreateBusinessObject(form.EntityName)
+        Dim dt As DataTable = bo.AddNewForm()
+        dt.Rows(0)(clave) = "TSTK"
+        dt.Rows(0)(descripcion) = "Prueba"
+        bo.Update(dt)
+        Try
+            Responder(Sub() form.Requery.InvokeOnClick(), Function(f As Form) DialogResult.OK)
+            form.Grid.Row = Pantallas.Fila(form.Grid, clave, "TSTK")
+            form.Grid.CurrentColumn = form.Grid.RootTable.Columns(clave)
+            form.Grid.EditMode = Janus.Windows.GridEX.EditMode.EditOn
+            Application.DoEvents()
+            Assert.AreEqual(Janus.Windows.GridEX.EditMode.EditOff, form.Grid.EditMode)
+        Finally
+            ShellSession.CloseForms()
+            bo.Delete(bo.SelOnPrimaryKey("TSTK"))
+        End Try
+    End Sub
+
 End Class
