@@ -376,9 +376,9 @@ Public Class MntoValoracionEvaluacionRiegos
 
 
 		' Copy keeps each row's state, so the valuation table goes whole, with its added, modified
-		' and deleted rows. The other three tables go only as their changes, or Nothing when
-		' unchanged.
-		Dim oData As RHRiesgoValoracion.datainfoUpdateValoracion = New RHRiesgoValoracion.datainfoUpdateValoracion(dtConsecuencia, dtProbabilidad, dtEvaluacion, Me.mdtRiesgoValoracion.Copy)
+		' and deleted rows, or Nothing while no consequence level has been loaded. The other three
+		' tables go only as their changes, or Nothing when unchanged.
+		Dim oData As RHRiesgoValoracion.datainfoUpdateValoracion = New RHRiesgoValoracion.datainfoUpdateValoracion(dtConsecuencia, dtProbabilidad, dtEvaluacion, If(Me.mdtRiesgoValoracion Is Nothing, Nothing, Me.mdtRiesgoValoracion.Copy))
 		ExpertisApp.ExecuteTask(Of RHRiesgoValoracion.datainfoUpdateValoracion)(AddressOf RHRiesgoValoracion.UpdateValoracion, oData)
 		Requery.InvokeOnClick()
 		' Probability levels may have changed on save, so the matrix columns are rebuilt before

@@ -121,4 +121,10 @@
         Assert.IsTrue(grid.Columns("Marca").Visible, "the grouping's MostrarMarca")
     End Sub
 
+    ''' <summary>The risk valuation saves without an error while it has no consequence levels yet (its first setting up).</summary>
+    <Test()> Public Sub LaValoracionDeRiesgosSinConsecuenciasSeGuarda()
+        Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MNTOVALORACIONEVALUACIONRIEGOS"), SimpleMnto)
+        Pantallas.SinMensajes(Sub() form.UpdateData())
+    End Sub
+
 End Class
