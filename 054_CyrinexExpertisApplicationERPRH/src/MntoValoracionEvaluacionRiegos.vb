@@ -385,6 +385,6 @@ Public Class MntoValoracionEvaluacionRiegos
 		' reloading. ADDColumnsGrid must come first because it recreates mdtGrid.
 		ADDColumnsGrid()
 		CargarDatos()
-		Me.RecordsState = RecordsState.Deleted
+		Me.RecordsState = RecordsState.Saved
 	End Sub
 End Class

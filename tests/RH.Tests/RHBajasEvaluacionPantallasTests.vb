@@ -121,10 +121,14 @@
         Assert.IsTrue(grid.Columns("Marca").Visible, "the grouping's MostrarMarca")
     End Sub
 
-    ''' <summary>The risk valuation saves without an error while it has no consequence levels yet (its first setting up).</summary>
+    ''' <summary>
+    ''' The risk valuation saves without an error while it has no consequence levels yet (its first
+    ''' setting up), and is shown again with nothing pending: its Requery stays on.
+    ''' </summary>
     <Test()> Public Sub LaValoracionDeRiesgosSinConsecuenciasSeGuarda()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MNTOVALORACIONEVALUACIONRIEGOS"), SimpleMnto)
         Pantallas.SinMensajes(Sub() form.UpdateData())
+        Assert.AreEqual(Janus.Windows.UI.InheritableBoolean.True, form.Requery.Enabled)
     End Sub
 
 End Class
