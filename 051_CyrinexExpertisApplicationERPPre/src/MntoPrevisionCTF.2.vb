@@ -112,9 +112,9 @@ Partial Public Class MntoPrevisionCTF
                 Me.AdvFormatoEnvase.Text = String.Empty
                 Me.AdvFormatoEnvase.Value = Nothing
 
-            ' Both packaging-format types clear only article, zone and the format itself.
-            ' Client, type, family and subfamily survive, which matches the columns locked for
-            ' these types in the grid.
+            ' Both packaging-format types clear only article and zone, and this one the format
+            ' too. Client, type, family and subfamily survive, which matches the columns locked
+            ' for these types in the grid.
             Case enumtpTipoPrevision.PrevCliArtFormatoEnvase
                 Me.fwiIDArticulo.TextBox.Clear()
                 Me.ULblDescArticulo.Text = String.Empty
@@ -127,6 +127,7 @@ Partial Public Class MntoPrevisionCTF
                 Me.AdvFormatoEnvase.Text = String.Empty
                 Me.AdvFormatoEnvase.Value = Nothing
 
+            ' The packaging format is kept as well, as the grid locks its column for this type.
             Case enumtpTipoPrevision.PrevDemandaCliFormatoEnvase
                 Me.fwiIDArticulo.TextBox.Clear()
                 Me.ULblDescArticulo.Text = String.Empty
@@ -135,9 +136,6 @@ Partial Public Class MntoPrevisionCTF
 
                 Me.fwiIDArticulo.Value = Nothing
                 Me.fwiIDZona.Value = Nothing
-
-                Me.AdvFormatoEnvase.Text = String.Empty
-                Me.AdvFormatoEnvase.Value = Nothing
 
             ' Clears all six search fields but leaves AdvFormatoEnvase as it was. For any type
             ' not listed above, a packaging format chosen earlier stays set.

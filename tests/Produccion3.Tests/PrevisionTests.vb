@@ -82,6 +82,34 @@
     End Sub
 
     ''' <summary>
+    ''' Moving to a forecast by customer and packaging format keeps the packaging format typed in the
+    ''' criteria, a key of that type's lines as the customer, type, family and subfamily are.
+    ''' </summary>
+    <Test()> Public Sub MntoPrevisionCTFConservaElFormatoDeEnvaseEnUnaPrevisionPorFormato()
+        Dim cab As New PrevisionCabecera
+        Dim dt As DataTable = cab.AddNew()
+        dt.Rows.Add(dt.NewRow())
+        dt.Rows(0)("IDPrevision") = "PRV51-F"
+        dt.Rows(0)("DescPrevision") = "Previsión por formato de envase"
+        dt.Rows(0)("TipoPrevision") = enumtpTipoPrevision.PrevDemandaCliFormatoEnvase
+        dt.Rows(0)("PlanMaestro") = False
+        dt.Rows(0)("FechaPrevision") = Date.Today
+        cab.Update(dt)
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPREVISIONCTF"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PRV51-F"}))
+            Dim formato As Cyrinex.Expertis.Engine.UI.AdvSearch = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvFormatoEnvase")
+            formato.Text = "B005075"
+            Pantallas.Salir(formato)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PRV51-F"}))
+            Assert.AreEqual("B005075", formato.Text)
+        Finally
+            Pantallas.Cerrar()
+            cab.Delete(cab.SelOnPrimaryKey("PRV51-F"))
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Generating PRV51-B from PRV51-A a year on and 10 % more gives its two lines; generating again
     ''' adds none (the same item and dates are there) and says so; overwriting gives them again.
     ''' </summary>
