@@ -137,8 +137,7 @@ Partial Public Class MntoPrevisionCTF
                 Me.fwiIDArticulo.Value = Nothing
                 Me.fwiIDZona.Value = Nothing
 
-            ' Clears all six search fields but leaves AdvFormatoEnvase as it was. For any type
-            ' not listed above, a packaging format chosen earlier stays set.
+            ' Clears all six search fields and the packaging format.
             Case Else
                 Me.fwiCliente.TextBox.Clear()
                 Me.lblcfwiCliente.Text = String.Empty
@@ -159,6 +158,9 @@ Partial Public Class MntoPrevisionCTF
                 Me.fwiTipo.Value = Nothing
                 Me.fwiFamilia.Value = Nothing
                 Me.fwiIDSubFamilia.Value = Nothing
+
+                Me.AdvFormatoEnvase.Text = String.Empty
+                Me.AdvFormatoEnvase.Value = Nothing
 
         End Select
 

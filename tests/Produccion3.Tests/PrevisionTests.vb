@@ -33,6 +33,20 @@
         Return New DataEngine().ExecuteTask(GetType(PrevisionLinea), "GenerarLineasPrevistas", datos)
     End Function
 
+    ''' <summary>A forecast PRV51-F by customer and packaging format, without lines.</summary>
+    Private Shared Function PrevisionPorFormato() As PrevisionCabecera
+        Dim cab As New PrevisionCabecera
+        Dim dt As DataTable = cab.AddNew()
+        dt.Rows.Add(dt.NewRow())
+        dt.Rows(0)("IDPrevision") = "PRV51-F"
+        dt.Rows(0)("DescPrevision") = "Previsión por formato de envase"
+        dt.Rows(0)("TipoPrevision") = enumtpTipoPrevision.PrevDemandaCliFormatoEnvase
+        dt.Rows(0)("PlanMaestro") = False
+        dt.Rows(0)("FechaPrevision") = Date.Today
+        cab.Update(dt)
+        Return cab
+    End Function
+
     ''' <summary>The screen shows the forecast with its lines and saves its description.</summary>
     <Test()> Public Sub MntoPrevisionMuestraLaPrevisionYGuardaSuDescripcion()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPREV"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
@@ -86,15 +100,7 @@
     ''' criteria, a key of that type's lines as the customer, type, family and subfamily are.
     ''' </summary>
     <Test()> Public Sub MntoPrevisionCTFConservaElFormatoDeEnvaseEnUnaPrevisionPorFormato()
-        Dim cab As New PrevisionCabecera
-        Dim dt As DataTable = cab.AddNew()
-        dt.Rows.Add(dt.NewRow())
-        dt.Rows(0)("IDPrevision") = "PRV51-F"
-        dt.Rows(0)("DescPrevision") = "Previsión por formato de envase"
-        dt.Rows(0)("TipoPrevision") = enumtpTipoPrevision.PrevDemandaCliFormatoEnvase
-        dt.Rows(0)("PlanMaestro") = False
-        dt.Rows(0)("FechaPrevision") = Date.Today
-        cab.Update(dt)
+        Dim cab As PrevisionCabecera = PrevisionPorFormato()
         Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPREVISIONCTF"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
         Try
             Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PRV51-F"}))
@@ -103,6 +109,23 @@
             Pantallas.Salir(formato)
             Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PRV51-F"}))
             Assert.AreEqual("B005075", formato.Text)
+        Finally
+            Pantallas.Cerrar()
+            cab.Delete(cab.SelOnPrimaryKey("PRV51-F"))
+        End Try
+    End Sub
+
+    ''' <summary>Clearing the criteria (Borrar criterios) clears the packaging format typed in them too.</summary>
+    <Test()> Public Sub MntoPrevisionCTFBorrarCriteriosBorraElFormatoDeEnvase()
+        Dim cab As PrevisionCabecera = PrevisionPorFormato()
+        Dim form As Cyrinex.Expertis.Engine.UI.SimpleMnto = DirectCast(Pantallas.Abrir("MPREVISIONCTF"), Cyrinex.Expertis.Engine.UI.SimpleMnto)
+        Try
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {"PRV51-F"}))
+            Dim formato As Cyrinex.Expertis.Engine.UI.AdvSearch = Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(form, "AdvFormatoEnvase")
+            formato.Text = "B005075"
+            Pantallas.Salir(formato)
+            Pantallas.Comando(form, "FilterDel")
+            Assert.AreEqual(String.Empty, formato.Text)
         Finally
             Pantallas.Cerrar()
             cab.Delete(cab.SelOnPrimaryKey("PRV51-F"))
