@@ -386,8 +386,8 @@ Public Class CIContaMovtos
     Dim fContabilizado_NIIF As New Filter
     Dim fContabilizado_Trib As New Filter
 
-    ' The default NoContabilizados adds no status condition. The empty group is still added below.
-    If Me.cboContabilizado.Value <> enumContabilizadoTodos.NoContabilizados Then
+    ' Todos adds no status condition. The empty group is still added below.
+    If Me.cboContabilizado.Value <> enumContabilizadoTodos.Todos Then
 
       ' The group starts as an Or, so in the NIIF case it also admits rows whose pending NIIF
       ' quantity is set and non-zero, and the tax quantity as well with multiple accounting.

@@ -13,11 +13,11 @@ Namespace Cyrinex.Expertis.Business.BusinessEnum
         PrimeraContabilizacion = 2
         Multiple = 3
         ParcialmenteContabilizado = 4
-        ' The stock movements screen's names (CIContaMovtos): its default puts no condition on the
-        ' state; the tax and NIIF states are the two of multiple accounting; partly posted takes the
+        ' The stock movements screen's names (CIContaMovtos): its default takes the unposted lines;
+        ' the tax and NIIF states are the two of multiple accounting; partly posted takes the
         ' lines with a NIIF quantity still pending; not posted in NIIF or in the tax accounting are
         ' the lines posted in the other one only (enumContabilizado.NoContabilizadoCont/Trib).
-        NoContabilizados = Todos
+        NoContabilizados = NoContabilizado
         Contabilizados = Contabilizado
         cnTerminologiaTributaria = PrimeraContabilizacion
         cnNormativaNIIF = Multiple

@@ -146,8 +146,9 @@
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAMOVTOS"), CIMnto)
         Ayudas.Control(Of AdvSearch)(form, "Articulo").Text = "A4-MESA"
         Ayudas.Control(Of AdvSearch)(form, "Almacen").Text = "A4ALM"
-        ' Its default puts no condition on the posting state: posted and unposted movements show,
-        ' with the running stock of the article in the warehouse.
+        ' With Todos, posted and unposted movements show, with the running stock of the article in
+        ' the warehouse.
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Todos))
         Ayudas.SinMensajes(Sub() form.Execute())
         Dim i As Integer = Ayudas.Fila(form.Grid, "IDLineaMovimiento", "390032")
         Ayudas.Fila(form.Grid, "IDLineaMovimiento", "390031")
@@ -166,6 +167,7 @@
     <Test()> Public Sub UnMovimientoContabilizadoEnUnMesCerradoNoSeDescontabiliza()
         Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAMOVTOS"), CIMnto)
         Ayudas.Control(Of AdvSearch)(form, "Articulo").Text = "A4-MESA"
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Todos))
         Ayudas.SinMensajes(Sub() form.Execute())
         form.CheckRecord(Ayudas.Fila(form.Grid, "IDLineaMovimiento", "390033"))
         Dim filas As Integer
@@ -173,6 +175,18 @@
         Assert.AreEqual(1, textos.Count)
         StringAssert.Contains("período cerrado", textos(0))
         Assert.AreEqual(2, Apuntes(390033, enumDiarioTipoApunte.AjustesStocksNegativos))
+    End Sub
+
+    <Test()> Public Sub CIContaMovtosAbreConLosMovimientosSinContabilizar()
+        Dim form As CIMnto = DirectCast(Ayudas.Abrir("CICONTAMOVTOS"), CIMnto)
+        Ayudas.Control(Of AdvSearch)(form, "Articulo").Text = "A4-MESA"
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.Contains("390031", Ayudas.Columna(form.Grid, "IDLineaMovimiento"))
+        Assert.IsFalse(Ayudas.Columna(form.Grid, "IDLineaMovimiento").Contains("390033"))
+
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Todos))
+        Ayudas.SinMensajes(Sub() form.Execute())
+        Assert.Contains("390033", Ayudas.Columna(form.Grid, "IDLineaMovimiento"))
     End Sub
 
     <Test()> Public Sub CIContaOFControlMuestraLasOperacionesDeLaOrden()
@@ -288,6 +302,7 @@
         Dim movimientos As DataTable = New DataEngine().Filter("tbHistoricoMovimiento", New InListFilterItem("IDLineaMovimiento", New Object() {9610031, 9610032}, FilterType.Numeric))
         Assert.IsTrue(movimientos.AsEnumerable().All(Function(r) CInt(r("Contabilizado")) = 1))
 
+        Ayudas.Valor(form, "cboContabilizado", CInt(enumContabilizadoTodos.Todos))
         Ayudas.SinMensajes(Sub() form.Execute())
         Ayudas.Marcar(form, "IDLineaMovimiento", "9610031")
         Ayudas.Marcar(form, "IDLineaMovimiento", "9610032")
