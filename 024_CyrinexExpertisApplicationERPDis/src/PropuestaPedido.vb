@@ -193,10 +193,10 @@ Public Class PropuestaPedido
                 bResult = True
             Case "FechaEntrega"
                 If IsDate(e.Value) Then
-                    ' InitialValue is the date the cell held before this edit, so the delivery
-                    ' date can only stay or move earlier: 10 March to 12 March is rejected, to 8
-                    ' March is accepted. A non-date entry sets no flag, so no rules run.
-                    If CDate(e.Value) > CDate(e.InitialValue) Then
+                    ' The row's original date is the sales order line's, kept through earlier
+                    ' edits: with 10 March there, 12 March is rejected and 8 March accepted, also
+                    ' after a move to 5 March. A non-date entry sets no flag, so no rules run.
+                    If CDate(e.Value) > CDate(CType(Grid1.GetRow.DataRow, DataRowView).Row("FechaEntrega", DataRowVersion.Original)) Then
                         e.Cancel = True
                         ExpertisApp.GenerateMessage("La fecha de entrega no puede ser posterior a la fecha del pedido de venta.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Else

@@ -111,6 +111,28 @@
         Assert.AreEqual(30.0, CDbl(dt.Select("IDComponente = 'D024-TUER'")(0)("QKits")))
     End Sub
 
+    <Test()> Public Sub PropuestaDeCompraAdmiteRetrasarLaEntregaSinPasarLaDelPedidoDeVenta()
+        ' The seeded sales line is due on 10 June; its proposal line was already moved to 5 June.
+        Dim info As New DataPrcPropuestaPedidoCompraDesdePedidoVenta With {.IDPedido = 990241}
+        info.Lineas.Add(New DataLineaPrcPropuestaPedidoCompraDesdePedidoVenta With {.IDLineaPedido = 990241, .QPedida = 30})
+        Dim frm As New Cyrinex.Expertis.Application.ERP.Disponibilidad.PropuestaPedido
+        frm.DataSource = CType(New DataEngine().RunProcess(GetType(PrcPropuestaPedidoCompraDesdePedidoVenta),
+                                                           New List(Of DataPrcPropuestaPedidoCompraDesdePedidoVenta)(New DataPrcPropuestaPedidoCompraDesdePedidoVenta() {info})), DataTable)
+        frm.DataSource.Rows(0)("FechaEntrega") = New Date(2026, 6, 5)
+        Ayudas.Responder(Sub() frm.Show(), DialogResult.OK)
+        Try
+            Dim grid As Grid = Ayudas.Control(Of Grid)(frm, "Grid1")
+            Dim textos As New List(Of String)
+            For Each dia As Integer In New Integer() {8, 12}
+                textos.AddRange(Ayudas.Responder(Sub() Ayudas.Escribir(grid, 0, "FechaEntrega", New Date(2026, 6, dia).ToString("d")), DialogResult.OK))
+            Next
+            ' 8 June is still before the sales line's date: only 12 June is refused.
+            Assert.AreEqual(1, textos.Where(Function(t) t.Contains("fecha del pedido de venta")).Count(), String.Join(" | ", textos))
+        Finally
+            Ayudas.Responder(Sub() frm.Close(), DialogResult.OK)
+        End Try
+    End Sub
+
     <Test()> Public Sub PropuestaYPedidoDeCompraDesdeUnaLineaDeVenta()
         Dim info As New DataPrcPropuestaPedidoCompraDesdePedidoVenta
         info.IDPedido = 990241
