@@ -134,6 +134,12 @@ Public Class ContratoCabecera
 
             BusinessProcesses.ProcessServer.ExecuteTask(Of DataCambioMoneda)(AddressOf NegocioGeneral.CambioMoneda, prm, services)
 
+            ' Each line's prices are taken from the old currency to the new one as well.
+            For Each dr As DataRow In dt.Rows
+                prm = New DataCambioMoneda(New DataRowPropertyAccessor(dr), CStr(data("IDMoneda", DataRowVersion.Original)), CStr(data("IDMoneda")), CDate(data("FechaContrato")))
+                BusinessProcesses.ProcessServer.ExecuteTask(Of DataCambioMoneda)(AddressOf NegocioGeneral.CambioMoneda, prm, services)
+            Next
+
             linea.Update(dt)
         End If
 

@@ -49,6 +49,31 @@
         End Try
     End Sub
 
+    ' The currency of a contract with lines changed on the screen and saved: its lines' prices are
+    ' taken to the new currency too (0.05 EUR at 0.9 EUR the dollar).
+    <Test()> Public Sub CambiarLaMonedaDeUnContratoConLineasConvierteSusPrecios()
+        Dim form As SimpleMnto = DirectCast(ShellSession.OpenProgram("MCONTRATO"), SimpleMnto)
+        Try
+            Ir(form, "CT135-1")
+            form.CurrentRow("IDMoneda") = "USD"
+            form.UpdateData()
+            Dim lineas As DataTable = New Cyrinex.Expertis.Engine.BE.DataEngine().Filter("tbContratoLinea", New StringFilterItem("IDContrato", "CT135-1"))
+            Assert.AreEqual(0.0556, CDbl(lineas.Rows(0)("Precio")), 0.000001)
+        Finally
+            ShellSession.CloseForms()
+            Dim c As Cyrinex.Expertis.Engine.BE.BusinessHelper = Contratos()
+            Dim dt As DataTable = c.SelOnPrimaryKey("CT135-1")
+            dt.Rows(0)("IDMoneda") = "EUR"
+            dt.Rows(0)("CambioA") = 1
+            dt.Rows(0)("CambioB") = 1
+            c.Update(dt)
+            Dim l As Cyrinex.Expertis.Engine.BE.BusinessHelper = Cyrinex.Expertis.Engine.BE.BusinessHelper.CreateBusinessObject("ContratoLinea")
+            dt = l.Filter(New StringFilterItem("IDContrato", "CT135-1"))
+            dt.Rows(0)("Precio") = 0.05
+            l.Update(dt)
+        End Try
+    End Sub
+
     ' A line needs its article, unit and dates, and a quantity other than zero; a full line is
     ' saved with the contract.
     <Test()> Public Sub UnaLineaNecesitaArticuloFechasYCantidad()
