@@ -178,7 +178,7 @@ Public Class CIDetalleRPedProgEDI
 
     Private Sub GetLastDelivery()
         Dim BHListEDI As New EDIPedidoVentaCabecera
-        Dim BusListEDI As New EDIPedidoVentaCabeceraInfo
+        Dim BusListEDI As EDIPedidoVentaCabeceraInfo
 
         Dim Qty As Double
         Dim AlbActual As Integer
@@ -191,6 +191,7 @@ Public Class CIDetalleRPedProgEDI
             Exit Sub
         End If
         If Len(FwiIDCliente.Text) > 0 And Len(FwiIDArticulo.Text) > 0 Then
+            BusListEDI = ExpertisApp.ExecuteTask(Of DataRow, EDIPedidoVentaCabeceraInfo)(AddressOf FuncionesIntegracionEDI.ObtenerUltimoEnvio, Me.CurrentRow)
             If Not BusListEDI Is Nothing Then
                 If BusListEDI.IDUltimoAlbaranExpertis <> 0 Then
                     AlbActual = BusListEDI.IDUltimoAlbaranExpertis

@@ -376,6 +376,34 @@
         End Try
     End Sub
 
+    ' A customer that checks the last delivery note: the detail of its EDI order whose last note is
+    ' not the last one Expertis served of the article shows the check as failed.
+    <Test()> Public Sub ElDetalleMarcaMalElUltimoAlbaranQueNoCoincide()
+        Dim cli As New Cliente
+        Dim dtCli As DataTable = cli.SelOnPrimaryKey("V002CLI")
+        Dim antes As Object = dtCli.Rows(0)("VerificarEDI")
+        dtCli.Rows(0)("VerificarEDI") = CInt(enumVerificarEDI.Ultimo_Albaran)
+        cli.Update(dtCli)
+        Dim cab As New EDIPedidoVentaCabecera
+        Dim dt As DataTable = cab.AddNewForm()
+        dt.Rows(0)("IDPedidoEDI") = 208003
+        dt.Rows(0)("PedidoCliente") = "PC-EDI-8"
+        dt.Rows(0)("IDCliente") = "V002CLI"
+        dt.Rows(0)("IDArticulo") = "V002-ART"
+        dt.Rows(0)("IDUltimoAlbaran") = 999
+        cab.Update(dt)
+        Try
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("CIDETRPEDI"), SimpleMnto)
+            form.NavigateToPrimaryKey(New Object() {208003})
+            Assert.IsFalse(Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.CheckBox)(form, "fwiUltAlbaranOK").Checked)
+        Finally
+            cab.Delete(cab.SelOnPrimaryKey(208003))
+            dtCli = cli.SelOnPrimaryKey("V002CLI")
+            dtCli.Rows(0)("VerificarEDI") = antes
+            cli.Update(dtCli)
+        End Try
+    End Sub
+
     ' A customer that checks the last delivery note of its EDI orders: an order whose last note
     ' is not the one Expertis served is left out of the integration, logged as an error.
     <Test()> Public Sub UnPedidoCuyoUltimoAlbaranNoCoincideNoSeIntegra()

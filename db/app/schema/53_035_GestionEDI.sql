@@ -12,7 +12,7 @@ SELECT c."IDPedidoEDI", c."ClaveEDI", c."PedidoCliente", c."FechaPedido", c."Fec
 
 CREATE VIEW "frmCIDetalleRPedProgEDI" AS
 SELECT c."IDPedidoEDI", c."FechaPedido", c."IDArticulo", c."IDCliente", c."IDConsignatario", c."IDPedido",
-       c."IDPrograma", c."PedidoCliente", cl."VerificarEDI", c."IDUltimoAlbaran" AS "IDUltAlbaranEDI",
+       c."IDPrograma", c."PedidoCliente", cl."VerificarEDI", c."IDUltimoAlbaran",
        c."QAcumuladaRecibida" AS "QAcumRecibidaEDI", c."QAcumuladaRetrasada" AS "QAcumRetrasada",
        (SELECT MIN(ac."RefCliente") FROM "tbArticuloCliente" ac
          WHERE ac."IDCliente" = c."IDCliente" AND ac."IDArticulo" = c."IDArticulo") AS "RefCliente",
