@@ -59,7 +59,7 @@ Public Class GestionDelfor97
     End Structure
 
     ''' <summary>
-    ''' Fixed-width layouts of the segment bodies. FileGetObject reads the fields in declaration
+    ''' Fixed-width layouts of the segment bodies. FileGet reads the fields in declaration
     ''' order, and each VBFixedString width is the number of characters consumed. Field order and
     ''' widths must therefore match the file exactly, including fields that are never used.
     ''' </summary>
@@ -374,8 +374,8 @@ Public Class GestionDelfor97
             ' this file.
             DeleteEDIErrors()
 
-            Dim PedidoVentaCab As New PedidoVentaCabecera
-            Dim PedidoVentaLin As New PedidoVentaLinea
+            Dim PedidoVentaCab As New EDIPedidoVentaCabecera
+            Dim PedidoVentaLin As New EDIPedidoVentaLinea
 
             dtPVC = PedidoVentaCab.AddNew
             dtPVL = PedidoVentaLin.AddNew
@@ -463,17 +463,22 @@ Public Class GestionDelfor97
                 FileClose(intFile)
             End Try
 
-            ' The file is archived only when reading finished without error, or when the user
-            ' agrees to continue. Otherwise it stays where it is. Leer still returns False after
-            ' an error, even if the user continues.
+            ' The headers and lines read are stored and the file archived only when reading
+            ' finished without error, or when the user agrees to continue. Otherwise nothing is
+            ' stored and the file stays where it is. Leer still returns False after an error,
+            ' even if the user continues.
             If Not blnError Then
                 Dim PedidoClienteCab As New EDIPedidoVentaCabecera
+                PedidoClienteCab.Update(dtPVC)
+                PedidoVentaLin.Update(dtPVL)
                 ' File.Move throws if the archive already holds a file with this name, and
                 ' MoveAFile turns that into False.
                 MoveAFile(DirectorioFichero, DirectorioCopia & "\" & strNomFichero)
             Else
                 If MessageBox.Show("Durante el proceso de interpretación se han detectado cabeceras de segmentos o calificadores desconocidos, para más información ver el listado de errores. ¿Desea continuar el proceso?", ExpertisApp.Title(), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     Dim RecepCab As New EDIPedidoVentaCabecera
+                    RecepCab.Update(dtPVC)
+                    PedidoVentaLin.Update(dtPVL)
                     MoveAFile(DirectorioFichero, DirectorioCopia & "\" & strNomFichero)
                 End If
             End If
@@ -544,17 +549,17 @@ Public Class GestionDelfor97
 
     Private Sub procesarUNB01(ByVal intFile As Integer, ByRef strBuzon As String)
         Dim UNB01 As New TpUNB01_DELFOR
-        FileGetObject(intFile, UNB01)
+        FileGet(intFile, UNB01)
         strBuzon = Trim(UNB01.D01_IDENTIFICACION_EMISOR)
     End Sub
     Private Sub procesarBGM01(ByVal intFile As Integer)
         Dim BGM01 As New TpBGM01_DELFOR
-        FileGetObject(intFile, BGM01)
+        FileGet(intFile, BGM01)
     End Sub
     Private Sub procesarDTM01(ByVal intFile As Integer, ByRef Cabecera As PedidosCabEDI)
         Dim DTM01 As New TpDTM01_DELFOR
         Dim dtmFechaEDI As String
-        FileGetObject(intFile, DTM01)
+        FileGet(intFile, DTM01)
 
         dtmFechaEDI = DTM01.D02_FECHA_PERIODO
         dtmFechaEDI = Date2000(Trim(dtmFechaEDI))
@@ -566,15 +571,15 @@ Public Class GestionDelfor97
 
     Private Sub procesarNAD01(ByVal intFile As Integer)
         Dim NAD01 As New TpNAD01_DELFOR
-        FileGetObject(intFile, NAD01)
+        FileGet(intFile, NAD01)
     End Sub
     Private Sub procesarCTA01(ByVal intFile As Integer)
         Dim CTA01 As New TpCTA01_DELFOR
-        FileGetObject(intFile, CTA01)
+        FileGet(intFile, CTA01)
     End Sub
     Private Sub procesarUNS01(ByVal intFile As Integer)
         Dim UNS01 As New TpUNS01_DELFOR
-        FileGetObject(intFile, UNS01)
+        FileGet(intFile, UNS01)
     End Sub
     Private Sub procesarNAD02(ByVal intFile As Integer, ByRef strCliente As String, ByRef Cabecera As PedidosCabEDI, ByRef blnPedidoGuardado As Boolean, ByRef blnError As Boolean, ByVal strBuzon As String)
         blnError = True
@@ -582,7 +587,7 @@ Public Class GestionDelfor97
         Dim NAD02 As New TpNAD02_DELFOR
         Dim strCodAcceso As String
         Dim dtClienteDir As DataTable
-        FileGetObject(intFile, NAD02)
+        FileGet(intFile, NAD02)
 
         strCodAcceso = Trim(NAD02.D02_ID_PARTE)
         Dim Cliente As New Cliente
@@ -615,12 +620,12 @@ Public Class GestionDelfor97
     End Sub
     Private Sub procesarLOC01(ByVal intFile As Integer)
         Dim LOC01 As New TpLOC01_DELFOR
-        FileGetObject(intFile, LOC01)
+        FileGet(intFile, LOC01)
     End Sub
 
     Private Sub procesarLOC02(ByVal intFile As Integer)
         Dim LOC02 As New TpLOC02_DELFOR
-        FileGetObject(intFile, LOC02)
+        FileGet(intFile, LOC02)
     End Sub
 
 
@@ -628,7 +633,7 @@ Public Class GestionDelfor97
         ' Unknown location qualifiers are logged but do not stop reading.
         blnError = False
         Dim LOC03 As New TpLOC03_DELFOR
-        FileGetObject(intFile, LOC03)
+        FileGet(intFile, LOC03)
         Dim strCalificador As String
         strCalificador = Trim(LOC03.D01_CALIF_LUGAR)
 
@@ -645,7 +650,7 @@ Public Class GestionDelfor97
     Private Sub procesarLIN01(ByVal intFile As Integer, ByRef strArticulo As String, ByRef Cabecera As PedidosCabEDI, ByRef Linea As PedidosLinEDI, ByRef blnPedidoGuardado As Boolean, ByRef blnError As Boolean)
         blnError = True
         Dim LIN01 As New TpLIN01_DELFOR
-        FileGetObject(intFile, LIN01)
+        FileGet(intFile, LIN01)
 
         Dim strCliente As String
         Dim strRefArticuloCliente As String
@@ -712,14 +717,14 @@ Public Class GestionDelfor97
 
     Private Sub procesarIMD01(ByVal intFile As Integer)
         Dim IMD01 As New TpIMD01_DELFOR
-        FileGetObject(intFile, IMD01)
+        FileGet(intFile, IMD01)
     End Sub
 
     Private Sub procesarQTY01(ByVal intFile As Integer, ByRef Cabecera As PedidosCabEDI, ByRef Linea As PedidosLinEDI, ByRef blnPedidoGuardado As Boolean, ByRef lngIDPedido As Long, ByRef dtPVC As DataTable, ByRef blnError As Boolean)
         blnError = False
         Dim QTY01 As New TpQTY01_DELFOR
         Dim strCalificador As String
-        FileGetObject(intFile, QTY01)
+        FileGet(intFile, QTY01)
 
         strCalificador = Trim(QTY01.D01_CALIF_CANTIDAD)
 
@@ -805,7 +810,7 @@ Public Class GestionDelfor97
         Dim RFF03 As New TpRFF03_DELFOR
         Dim strNumReferencia As String
 
-        FileGetObject(intFile, RFF03)
+        FileGet(intFile, RFF03)
 
         ' ultimo_albaran is a Long, so the trimmed reference is converted implicitly and must be
         ' numeric. A blank reference stores 0.
@@ -819,7 +824,7 @@ Public Class GestionDelfor97
 
     Private Sub procesarRFF01(ByVal intFile As Integer)
         Dim RFF01 As New TpRFF01_DELFOR
-        FileGetObject(intFile, RFF01)
+        FileGet(intFile, RFF01)
     End Sub
 
 
@@ -827,7 +832,7 @@ Public Class GestionDelfor97
         blnError = False
         Dim RFF02 As New TpRFF02_DELFOR
         Dim strCalificador As String
-        FileGetObject(intFile, RFF02)
+        FileGet(intFile, RFF02)
 
         strCalificador = Trim(RFF02.D01_CALIF_REFERENCIA)
         Select Case strCalificador
@@ -847,22 +852,22 @@ Public Class GestionDelfor97
 
     Private Sub procesarDTM06(ByVal intFile As Integer)
         Dim DTM06 As New TpDTM06_DELFOR
-        FileGetObject(intFile, DTM06)
+        FileGet(intFile, DTM06)
         'Foto de la fecha de planificación del año acumulado
     End Sub
     Private Sub procesarDTM08(ByVal intFile As Integer)
         Dim DTM08 As New TpDTM08_DELFOR
-        FileGetObject(intFile, DTM08)
+        FileGet(intFile, DTM08)
     End Sub
 
 
     Private Sub procesarDTM09(ByVal intFile As Integer)
         Dim DTM09 As New TpDTM09_DELFOR
-        FileGetObject(intFile, DTM09)
+        FileGet(intFile, DTM09)
     End Sub
     Private Sub procesarSCC01(ByVal intFile As Integer, ByRef Linea As PedidosLinEDI)
         Dim SCC01 As New TpSCC01_DELFOR
-        FileGetObject(intFile, SCC01)
+        FileGet(intFile, SCC01)
 
         ' The status applies to every schedule line built afterwards, until the next SCC01.
         Linea.Estado_EDI = Trim(SCC01.D01_INDICADOR_ESTADO_PLA_ENT_COD)
@@ -872,7 +877,7 @@ Public Class GestionDelfor97
         Dim DTM07 As New TpDTM07_DELFOR
         Dim dtmFechaEDI As String
 
-        FileGetObject(intFile, DTM07)
+        FileGet(intFile, DTM07)
         Dim strCalificador As String
         strCalificador = Trim(DTM07.D01_CALIF_FECHA_PER)
         Select Case strCalificador
@@ -915,16 +920,16 @@ Public Class GestionDelfor97
 
     Private Sub procesarUNS02(ByVal intFile As Integer)
         Dim UNS02 As New TpUNS02_DELFOR
-        FileGetObject(intFile, UNS02)
+        FileGet(intFile, UNS02)
     End Sub
 
     Private Sub procesarGIS01(ByVal intFile As Integer)
         Dim GIS01 As New TpGIS01_DELFOR
-        FileGetObject(intFile, GIS01)
+        FileGet(intFile, GIS01)
     End Sub
 
     Private Sub procesarPIA01(ByVal intFile As Integer)
         Dim PIA01 As New TpPIA01_DELFOR
-        FileGetObject(intFile, PIA01)
+        FileGet(intFile, PIA01)
     End Sub
 End Class

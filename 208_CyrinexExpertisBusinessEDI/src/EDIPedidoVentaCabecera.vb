@@ -34,6 +34,15 @@ Public Class EDIPedidoVentaCabecera
         updateProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
     End Sub
 
+    ''' <summary>
+    ''' A new header gets its number at once, so that the lines read before it is saved (035
+    ''' GestionDelfor97) can point to it.
+    ''' </summary>
+    Protected Overrides Sub RegisterAddnewTasks(ByVal addnewProcess As Process)
+        MyBase.RegisterAddnewTasks(addnewProcess)
+        addnewProcess.AddTask(Of DataRow)(AddressOf AsignarValoresVacios)
+    End Sub
+
     <Task()> Public Shared Sub AsignarValoresVacios(ByVal data As DataRow, ByVal services As ServiceProvider)
         ' An identifier already on the row is never replaced, so the number that
         ' ADDEDIPVCabecera assigns survives the update.

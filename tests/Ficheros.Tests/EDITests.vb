@@ -318,6 +318,36 @@
         bo.Delete(cab)
     End Sub
 
+    ''' <summary>A DELFOR 97 segment: its tag, then its fields at their widths, then the two-character separator.</summary>
+    Private Shared Function Segmento(ByVal tag As String, ByVal ParamArray campos() As Object) As String
+        Dim sb As New System.Text.StringBuilder(tag)
+        For i As Integer = 0 To campos.Length - 1 Step 2
+            sb.Append(CStr(campos(i + 1)).PadRight(CInt(campos(i))))
+        Next
+        Return sb.Append(vbCrLf).ToString()
+    End Function
+
+    ' A DELFOR 97 delivery schedule of the EDI customer read to its end: its order and schedule line
+    ' are stored as an EDI order.
+    <Test()> Public Sub UnProgramaDelfor97LeidoQuedaComoPedidoEDI()
+        Dim fichero As String = Path.Combine(carpeta, "delfor.txt")
+        File.WriteAllText(fichero, Segmento("UNB01", 70, "BUZON01", 328, "") & _
+            Segmento("NAD02", 6, "ST", 34, "8400000000017", 894, "") & _
+            Segmento("RFF02", 6, "ON", 70, "PC-DELFOR-1", 12, "") & _
+            Segmento("LIN01", 12, "1", 6, "", 70, "REF-100", 34, "") & _
+            Segmento("QTY01", 6, "113", 30, "40", 6, "") & _
+            Segmento("DTM08", 6, "17", 70, "20260404", 6, ""))
+        Try
+            Assert.IsTrue(New GestionDelfor97("0", "1", fichero, carpeta).Leer())
+            Dim cab As DataTable = New EDIPedidoVentaCabecera().Filter(New StringFilterItem("PedidoCliente", "PC-DELFOR-1"))
+            Assert.AreEqual("EDICLI", cab.Rows(0)("IDCliente"))
+            Dim lin As DataTable = New EDIPedidoVentaLinea().Filter(New NumberFilterItem("IDPedidoEDI", cab.Rows(0)("IDPedidoEDI")))
+            Assert.AreEqual(40, lin.Rows(0)("QProgramada"))
+        Finally
+            BorrarPedidoEDI("PC-DELFOR-1")
+        End Try
+    End Sub
+
     ' A header file that ends in a blank line: the headers before it are stored.
     <Test()> Public Sub UnaLineaEnBlancoEnLasCabecerasNoDetieneLaLectura()
         Dim datos As New dataFicheros
