@@ -232,9 +232,9 @@ Partial Public Class MntoFicherosDeclaracionDatos
         ' old value.
         Me.NTxtTotalBIBC.Text = 0
 
-        ' Every numeric box directly inside PnlBizBC is summed, with no model-tag filter.
-        ' Blank boxes count as zero. Boxes of 100 and 50 give 150.
-        For Each ctrl As Control In (CType(Me.PnlBizBC, Control).Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox).ToList)
+        ' The base boxes of PnlBizBC (names containing "ntxtCompBI") are summed, with no
+        ' model-tag filter. Blank boxes count as zero. Boxes of 100 and 50 give 150.
+        For Each ctrl As Control In (CType(Me.PnlBizBC, Control).Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox AndAlso p.Name.Contains("ntxtCompBI")).ToList)
             Me.NTxtTotalBIBC.Text = CDbl(Nz(Me.NTxtTotalBIBC.Text, 0)) + CDbl(Nz(ctrl.Text, 0))
         Next
         ' The Bizkaia total is recalculated from this subtotal, so it must follow the loop.
@@ -243,8 +243,8 @@ Partial Public Class MntoFicherosDeclaracionDatos
     Private Sub CalculoTotalBCCuotaSopor()
         Me.ntxtTotalDeducibleCompraCuotaSoportada.Text = 0
 
-        ' This sums the same PnlBizBC boxes as CalculoTotalBCBI, only into a different total.
-        For Each ctrl As Control In (CType(Me.PnlBizBC, Control).Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox).ToList)
+        ' This sums the PnlBizBC boxes whose names contain "ntxtCompraCuotaSoportada".
+        For Each ctrl As Control In (CType(Me.PnlBizBC, Control).Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox AndAlso p.Name.Contains("ntxtCompraCuotaSoportada")).ToList)
             Me.ntxtTotalDeducibleCompraCuotaSoportada.Text = CDbl(Nz(Me.ntxtTotalDeducibleCompraCuotaSoportada.Text, 0)) + CDbl(Nz(ctrl.Text, 0))
 
         Next
@@ -253,8 +253,8 @@ Partial Public Class MntoFicherosDeclaracionDatos
     Private Sub CalculoTotalBCCuotaDeduc()
         Me.ntxtTotalDeducibleCompraCuotaDeducible.Text = 0
 
-        ' This sums the same PnlBizBC boxes as CalculoTotalBCBI, only into a different total.
-        For Each ctrl As Control In (CType(Me.PnlBizBC, Control).Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox).ToList)
+        ' This sums the PnlBizBC boxes whose names contain "ntxtCompraCuotaDeducible".
+        For Each ctrl As Control In (CType(Me.PnlBizBC, Control).Controls.Cast(Of Control).Where(Function(p) TypeOf p Is Cyrinex.Expertis.Engine.UI.NumericTextBox AndAlso p.Name.Contains("ntxtCompraCuotaDeducible")).ToList)
             Me.ntxtTotalDeducibleCompraCuotaDeducible.Text = CDbl(Nz(Me.ntxtTotalDeducibleCompraCuotaDeducible.Text, 0)) + CDbl(Nz(ctrl.Text, 0))
         Next
         CalculoTotalBizkaiaCuotaDeduc()

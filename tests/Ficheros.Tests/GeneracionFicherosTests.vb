@@ -166,4 +166,24 @@
         End Try
     End Sub
 
+    ' The purchases' base of the Bizkaia panel of a declaration's data, 1000 at the normal rate and
+    ' left: the base total is 1000 and the supported and deductible quota totals 210 each.
+    <Test()> Public Sub LaBaseDeLasComprasDaSusTotalesDeCuota()
+        Dim datos As New DataFichDeclaDatos(260002, "TXT01", 2024, 1, #1/1/2024#, #12/31/2024#, enumFichPeriodoDeclaracion.Anual)
+        ExpertisApp.ExecuteTask(Of DataFichDeclaDatos)(AddressOf FicherosModeloDeclaracionDatos.CheckExistsData, datos)
+        Dim bo As New FicherosModeloDeclaracionDatos
+        Try
+            Dim form As Form = Nothing
+            Pantallas.SinMensajes(Sub() form = ExpertisApp.OpenForm("MNTOFICHDECLADAT", New FilterItem("ID", FilterOperator.Equal, 260002),
+                                      New Cyrinex.Expertis.Application.ERP.GeneracionFicheros.DataFrmDeclaDatos("Datos Fichero: TXT01", datos, False)))
+            Dim nor As NumericTextBox = Pantallas.Control(Of NumericTextBox)(form, "ntxtCompBINOR")
+            nor.Value = 1000
+            Pantallas.Salir(nor)
+            CollectionAssert.AreEqual({1000.0, 210.0, 210.0}, From nombre In {"NTxtTotalBIBC", "ntxtTotalDeducibleCompraCuotaSoportada", "ntxtTotalDeducibleCompraCuotaDeducible"}
+                                                               Select CDbl(Pantallas.Control(Of NumericTextBox)(form, nombre).Text))
+        Finally
+            bo.Delete(bo.Filter(New NumberFilterItem("ID", 260002)))
+        End Try
+    End Sub
+
 End Class
