@@ -524,7 +524,7 @@ Public Class MntoFicherosDeclaracion
                             oRpt.Parameters(StrParameter).Values.Add(data.Parameters(StrParameter))
                         Next
                     End If
-
+                    ExpertisApp.OpenReport(oRpt)
                 End If
 
             End If

@@ -186,4 +186,35 @@
         End Try
     End Sub
 
+    ' A 320G declaration whose model names no report, viewed from its VerInforme cell, opens the report
+    ' of the former model the files' parameters hold (320: report 320G).
+    <Test()> Public Sub La320GSinInformeAbreElInformeDelModeloAnterior()
+        Dim modelo As New FicherosModelo, decla As New FicherosModeloDeclaracion
+        Try
+            Dim m As DataTable = modelo.AddNewForm()
+            m.Rows(0)("IDModelo") = "320G" : m.Rows(0)("DescModelo") = "320 Gipuzkoa" : m.Rows(0)("PeriodoDeclaracion") = 6 : m.Rows(0)("TipoSalida") = 1 : m.Rows(0)("Declaracion") = True
+            modelo.Update(m)
+            Dim d As DataTable = decla.AddNewForm()
+            d.Rows(0)("IDDeclaracion") = 260003 : d.Rows(0)("IDTipoFichero") = "320G" : d.Rows(0)("FechaDeclaracion") = #1/1/2024#
+            d.Rows(0)("Ejercicio") = 2024 : d.Rows(0)("AñoDeclaracionIVA") = 2024 : d.Rows(0)("NDeclaracionIVA") = 1
+            decla.Update(d)
+            Using TestSession.EnterCall()
+                AdminData.Execute("UPDATE tbFicherosParametros SET Modelo = '320'")
+            End Using
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MNTOFICHDECLA"), SimpleMnto)
+            form.NavigateToPrimaryKey(New Object() {"320G"})
+            Application.DoEvents()
+            Dim grid As Grid = Pantallas.Control(Of Grid)(form, "GrdDeclaraciones")
+            grid.Row = Pantallas.Fila(grid, "IDDeclaracion", "260003")
+            Pantallas.SinMensajes(Sub() form.GetType().GetMethod("AccionVerInforme", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing))
+            Assert.AreEqual("320G", Ayudas.Documento().Name)
+        Finally
+            Using TestSession.EnterCall()
+                AdminData.Execute("UPDATE tbFicherosParametros SET Modelo = ''")
+            End Using
+            decla.Delete(decla.Filter(New NumberFilterItem("IDDeclaracion", 260003)))
+            modelo.Delete(modelo.Filter(New StringFilterItem("IDModelo", "320G")))
+        End Try
+    End Sub
+
 End Class

@@ -16,3 +16,10 @@ SELECT standin.seed_program('Contabilidad', 'Ficheros oficiales', 'CIFICHLISTAFA
 SELECT standin.seed_program('Contabilidad', 'Ficheros oficiales', 'TIPOIVAFICH', 'Tipos de IVA (ficheros)', 'Expertis.Application.ERP.GeneracionFicheros', 'Cyrinex.Expertis.Application.ERP.GeneracionFicheros.MntoTipoIva');
 SELECT standin.seed_entity('FicherosModeloInfo', 'tbFicherosModeloInfo', 'Cyrinex.Expertis.Business.Ficheros.FicherosModeloInfo', 'Expertis.Business.Ficheros', 'Descripcion', '{IDModeloInfo}', '{Descripcion}');
 SELECT standin.seed_entity('InmueblesCabecera', 'tbInmuebleCabecera', 'Cyrinex.Expertis.Business.Ficheros.InmueblesCabecera', 'Expertis.Business.Ficheros', 'IDInmueble', '{ID}', '{IDInmueble}');
+-- The reports a 320G declaration prints from the declarations' screen, by the former model of the
+-- files' parameters (320 or 330).
+INSERT INTO xreport (idinforme, alias, descinforme, nombinforme, idtipoinforme)
+SELECT md5('xreport:' || r.alias)::uuid, r.alias, r.descr, r.alias || '.rpt', 3
+  FROM (VALUES ('320G', 'Declaración 320 (Gipuzkoa)'),
+               ('330G', 'Declaración 330 (Gipuzkoa)')) AS r (alias, descr)
+ WHERE NOT EXISTS (SELECT 1 FROM xreport x WHERE lower(x.alias) = lower(r.alias));
