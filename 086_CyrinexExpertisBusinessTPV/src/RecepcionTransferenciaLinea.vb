@@ -224,9 +224,10 @@ Public Class RecepcionTransferenciaLinea
                 Dim oDat As New DataActuaSolDr(data)
                 ProcessServer.ExecuteTask(Of DataActuaSolDr)(AddressOf RecepcionTransferenciaLinea.ActualizarSolicitudLinea, oDat, services)
             ElseIf data.RowState = DataRowState.Modified Then
-                ' A changed link is sent as a removal; an unchanged link overwrites the received
-                ' quantity with the current one.
-                If Nz(data("IdSolicitudLinea", DataRowVersion.Original), Nothing) <> Nz(data("IdSolicitudLinea"), Nothing) Then
+                ' A changed link is sent as a removal from the request line it had; a new link on a
+                ' line that had none, or an unchanged link, overwrites the received quantity with the
+                ' current one.
+                If Length(data("IdSolicitudLinea", DataRowVersion.Original)) > 0 AndAlso Nz(data("IdSolicitudLinea", DataRowVersion.Original), Nothing) <> Nz(data("IdSolicitudLinea"), Nothing) Then
                     Dim oDat As New DataActuaSolDr(data, True)
                     ProcessServer.ExecuteTask(Of DataActuaSolDr)(AddressOf RecepcionTransferenciaLinea.ActualizarSolicitudLinea, oDat, services)
 
@@ -251,18 +252,20 @@ Public Class RecepcionTransferenciaLinea
 
     End Sub
     ''' <summary>
-    ''' Updates the request line that IdSolicitudLinea points to. That key must match an existing
-    ''' request line, because an empty result fails at Rows(0).
+    ''' Updates the request line that IdSolicitudLinea points to (on removal, the one the saved line
+    ''' pointed to). That key must match an existing request line, because an empty result fails at
+    ''' Rows(0).
     ''' </summary>
     <Task()> Public Shared Sub ActualizarSolicitudLinea(ByVal data As DataActuaSolDr, ByVal services As ServiceProvider)
         Dim Solicitud As New SolicitudTransferenciaLinea
-        Dim dtSol As DataTable = Solicitud.SelOnPrimaryKey(data.DrLineaTransferencia("IdSolicitudLinea"))
+        Dim Version As DataRowVersion = If(data.Borrado AndAlso data.DrLineaTransferencia.HasVersion(DataRowVersion.Original), DataRowVersion.Original, DataRowVersion.Default)
+        Dim dtSol As DataTable = Solicitud.SelOnPrimaryKey(data.DrLineaTransferencia("IdSolicitudLinea", Version))
         Dim drSol As DataRow = dtSol.Rows(0)
-        ' On removal the line's quantity is subtracted from what was received, for example 10 - 4
-        ' = 6. Otherwise the received quantity is overwritten with this line's quantity, not added
-        ' to it.
+        ' On removal the saved line's quantity is subtracted from what was received, for example
+        ' 10 - 4 = 6. Otherwise the received quantity is overwritten with this line's quantity, not
+        ' added to it.
         If data.Borrado Then
-            drSol("CantidadRecibida") = drSol("CantidadRecibida") - data.DrLineaTransferencia("CantidadTransferida")
+            drSol("CantidadRecibida") = drSol("CantidadRecibida") - data.DrLineaTransferencia("CantidadTransferida", Version)
         Else
             drSol("CantidadRecibida") = data.DrLineaTransferencia("CantidadTransferida")
         End If

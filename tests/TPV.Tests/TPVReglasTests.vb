@@ -166,6 +166,41 @@
         Assert.AreEqual(0, r.IDAlbaranTransferencia.Length)
     End Sub
 
+    ''' <summary>
+    ''' A saved receipt line moved to another request line gives its quantity back to the request line
+    ''' it leaves (which goes back to pending); the other one keeps what it had.
+    ''' </summary>
+    <Test()> Public Sub CambiarLaSolicitudDeUnaLineaRecibidaDevuelveSuCantidadALaQueDeja()
+        Dim sol As New NegTPV.SolicitudTransferenciaLinea
+        Dim dtSol As DataTable = sol.AddNew()
+        For Each s As Object() In New Object()() {New Object() {990871, 4}, New Object() {990872, 6}}
+            Dim rs As DataRow = dtSol.NewRow()
+            rs("IdSolicitudLinea") = s(0) : rs("IDSolicitud") = 190201 : rs("IDArticulo") = "CAJ019-LIB" : rs("CantidadSolicitada") = 10
+            rs("CantidadRecibida") = s(1) : rs("EstadoLinea") = enumSTLEstadoLinea.Recogida
+            dtSol.Rows.Add(rs)
+        Next
+        sol.Update(dtSol)
+        Dim lin As New NegTPV.RecepcionTransferenciaLinea
+        Dim dt As DataTable = lin.AddNew()
+        Dim r As DataRow = dt.NewRow()
+        r("IdAlbaranTransferenciaLinea") = 990873 : r("IdAlbaranTransferencia") = 190301 : r("IdSolicitudLinea") = 990871
+        r("IDArticulo") = "CAJ019-LIB" : r("IDAlmacenOrigen") = "V001ALM" : r("IDAlmacenDestino") = "V002ALM" : r("CantidadTransferida") = 4
+        dt.Rows.Add(r)
+        lin.Update(dt)
+        Try
+            dt = lin.SelOnPrimaryKey(990873)
+            dt.Rows(0)("IdSolicitudLinea") = 990872
+            lin.Update(dt)
+            Dim dejada As DataRow = sol.SelOnPrimaryKey(990871).Rows(0)
+            Assert.AreEqual(0, CDbl(dejada("CantidadRecibida")), 0.001, "the request line left")
+            Assert.AreEqual(enumSTLEstadoLinea.Pendiente, CType(dejada("EstadoLinea"), enumSTLEstadoLinea))
+            Assert.AreEqual(6, CDbl(sol.SelOnPrimaryKey(990872).Rows(0)("CantidadRecibida")), 0.001, "the request line taken")
+        Finally
+            lin.Delete(lin.SelOnPrimaryKey(990873))
+            sol.Delete(sol.SelOnPrimaryKey(990871)) : sol.Delete(sol.SelOnPrimaryKey(990872))
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>Sales of the test shop (TPV086) made through their business objects.</summary>
