@@ -270,7 +270,7 @@ Public Class PrcContabilizacionCobroAutomatico
         If ProcessServer.ExecuteTask(Of DataPrcContabilizacionCobroAutomatico, Boolean)(AddressOf EsAnticipo, data, services) Then
             Return False
         Else
-            Return ProcessServer.ExecuteTask(Of DataPrcContabilizacionCobroAutomatico, Boolean)(AddressOf ProcesoContabilizacion.NotTipoRemesaBancoACliente, data, services)
+            Return ProcessServer.ExecuteTask(Of DataPrcContabilizacionCobroAutomatico, Boolean)(AddressOf ProcesoContabilizacion.TipoRemesaBancoAEfectosClientes, data, services)
         End If
     End Function
 

@@ -173,4 +173,17 @@
         Assert.AreEqual(100, CDbl(saldo.Rows(0)("SaldoA")))
     End Sub
 
+    <Test()> Public Sub ElCobroAutomaticoDeRemesasAlDescuentoNoPasaPorLaRamaDeLasNegociadas()
+        ' Remittances posted bank against discounted bills (TASIREMESA 1): the dispatcher runs its
+        ' discounted branch; the negotiated one is for bank against customers' bills (2).
+        Parametro("TASIREMESA", CStr(CInt(enumTipoAsientoRemesa.Banco_a_Desc_Efectos)))
+        Try
+            Dim d As New DataPrcContabilizacionCobroAutomatico(New DataSimulacionContableInfoCobroAutomatico())
+            Assert.IsTrue(Tarea(Of DataPrcContabilizacionCobroAutomatico, Boolean)(AddressOf PrcContabilizacionCobroAutomatico.RemesaNotTipoRemesaBancoAClienteYNoAnticipo, d))
+            Assert.IsFalse(Tarea(Of DataPrcContabilizacionCobroAutomatico, Boolean)(AddressOf PrcContabilizacionCobroAutomatico.TipoRemesaBancoAEfectosClientesYNoAnticipo, d))
+        Finally
+            Parametro("TASIREMESA", "0")
+        End Try
+    End Sub
+
 End Class
