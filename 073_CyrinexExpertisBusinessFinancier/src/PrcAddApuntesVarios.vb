@@ -218,13 +218,13 @@ Public Class PrcContabilizacionVarios
             cta2 = data.IDEjercicioTributario
             cta = data.IDEjercicio
 
-            ' A line already posted to the accounting book gets no tax-book element, and one
-            ' posted to the tax book gets no accounting element.
+            ' A line already posted to the accounting book gets no accounting element, and one
+            ' posted to the tax book gets no tax-book element.
             If row("Contabilizado") = enumContabilizado.CorrectamenteContabilizadoContable Then
-                cta2 = String.Empty
+                cta = String.Empty
             End If
             If row("Contabilizado") = enumContabilizado.CorrectamenteContabilizadoFiscal Then
-                cta = String.Empty
+                cta2 = String.Empty
             End If
 
             ' Without grouping, each line gets its own header in each book it still needs.
@@ -279,8 +279,8 @@ Public Class PrcContabilizacionVarios
         Next
 
         ' Tax-book headers are appended after all accounting ones. Example: three ungrouped
-        ' lines, one already posted to the accounting book, give three accounting headers
-        ' followed by two tax headers.
+        ' lines, one already posted to the tax book, give three accounting headers followed
+        ' by two tax headers.
         If Not aContabilizarMultiple Is Nothing AndAlso aContabilizarMultiple.Length > 0 Then
             For c As Integer = 0 To aContabilizarMultiple.Length - 1
                 ReDim Preserve aContabilizar(aContabilizar.Length)
