@@ -43,10 +43,15 @@ Public Class MntoAccionOT
     End Sub
 
     <Task()> Public Shared Sub ValidarDatos(ByVal data As DataRow, ByVal services As ServiceProvider)
-        ' Only rows in Added state get the key check, so a modified row is not re-checked
-        ' here. Unlike the other catalogues, no description field is checked.
+        ' Key and description are checked on every save. The per-key check runs only for new
+        ' rows.
+        Dim oParam As New Comunes.DataValidateEntity
+        oParam.Campos = New String(1) {}
+        oParam.Campos(0) = "IDAccionOT"
+        oParam.Campos(1) = "DescAccionOT"
+        oParam.Data = data
+        ProcessServer.ExecuteTask(Of Comunes.DataValidateEntity)(AddressOf Comunes.ValidarDatosClavePrimaria, oParam, services)
         If data.RowState = DataRowState.Added Then
-            Dim oParam As New Comunes.DataValidateEntity
             oParam.Entidad = New MntoAccionOT
             oParam.ValorKeyField = data("IDAccionOT")
 

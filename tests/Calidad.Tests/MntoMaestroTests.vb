@@ -84,6 +84,22 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnaAccionSinDescripcionNoSeGuarda()
+        Dim bo As New Cyrinex.Expertis.Business.Mnto.MntoAccionOT
+        Dim form As GridMnto = DirectCast(Abrir("MNTOACCIONOT"), GridMnto)
+        Try
+            Dim dt As DataTable = DirectCast(form.Grid.DataSource, DataTable)
+            Dim fila As DataRow = dt.NewRow()
+            fila("IDAccionOT") = "TST"
+            dt.Rows.Add(fila)
+            StringAssert.Contains("DescAccionOT es Obligatorio", Assert.Catch(Of Exception)(Sub() form.UpdateData()).Message)
+            Assert.AreEqual(0, bo.SelOnPrimaryKey("TST").Rows.Count)
+        Finally
+            bo.Delete(bo.SelOnPrimaryKey("TST"))
+            ShellSession.CloseForms()
+        End Try
+    End Sub
+
     <Test()> Public Sub MntoPrioridadesMuestraLasPrioridadesYGuardaUnaNueva()
         Dim bo As New Cyrinex.Expertis.Business.Mnto.MntoOTPrioridad
         Dim form As GridMnto = DirectCast(Abrir("MNTOPRIORIDAD"), GridMnto)
