@@ -109,11 +109,11 @@ Public Class MntoOTPrevLinea
         If Length(data.Value) > 0 AndAlso data.ColumnName = "QPrev" AndAlso Not IsNumeric(data.Value) Then _
             Engine.BE.ApplicationService.GenerateError("Campo no numérico.")
 
-        ' Only material lines store the new value and get the article description and supplier
-        ' lookup; every line type still has its amount recalculated below.
-        If data.Current("Tipo") = BusinessEnum.enumOTTipoLineasPrev.Material Then
+        ' Every line type stores the new value, so its amount is recalculated below from it; only
+        ' material lines get the article description and supplier lookup.
+        data.Current(data.ColumnName) = data.Value
 
-            data.Current(data.ColumnName) = data.Value
+        If data.Current("Tipo") = BusinessEnum.enumOTTipoLineasPrev.Material Then
 
             If data.ColumnName = "IDArticulo" Then
                 ' Obtenemos la descripción del artículo

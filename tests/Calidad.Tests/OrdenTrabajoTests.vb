@@ -133,6 +133,16 @@
         Assert.AreEqual(37.5, l("ImporteA"))
     End Sub
 
+    <Test()> Public Sub LaCantidadDeUnaLineaPrevistaDeManoDeObraValoraLaLinea()
+        Dim bo As New MntoOTPrevLinea
+        Dim l As New BusinessData(NuevaFila(bo, New Object() {"Tipo", enumOTTipoLineasPrev.ManoObra}).Rows(0))
+        For Each cambio As Object() In New Object()() {New Object() {"UDTiempo", enumorTiempo.Horas}, New Object() {"TasaPrevModA", 30}, _
+                                                        New Object() {"TiempoOperario", 2}, New Object() {"QPrev", 3}}
+            l = bo.ApplyBusinessRule(CStr(cambio(0)), cambio(1), l, New BusinessData)
+        Next
+        Assert.AreEqual(180, l("ImporteA"), "3 operators, 2 h at 30")
+    End Sub
+
     <Test()> Public Sub ElPrecioDeVentaSaleDelCosteYElMargen()
         Dim l As BusinessData = LineaControl(0, enumOTTipoLineasControl.MOD, "UDTiempo", enumorTiempo.Horas, "TasaModA", 40, "TiempoOperario", 3, "Margen", 25)
         Assert.AreEqual(50, l("PrecioVentaA"), "40 raised 25%")
