@@ -87,11 +87,11 @@ Partial Public Class CalculoFacturacion
                     linea("ImpIva") = xRound(linea("Importe") * FactorIva / 100, data.RedondeoImp)
                     linea("Agrupacion") = data.infoPrefactura.AgrupacionDelCliente
 
-                    ' These carry the due item's totals, not the insurance line's own figures.
-                    ' CalcularTotales later overwrites them with the grouping totals.
-                    linea("ImporteLineas") = data.infoVencimiento.Importe
-                    linea("ImporteLineasIva") = data.infoVencimiento.ImpIva
-                    linea("Importetotal") = data.infoVencimiento.Importe + data.infoVencimiento.ImpIva
+                    ' These carry the insurance line's own figures. CalcularTotales later
+                    ' overwrites them with the grouping totals.
+                    linea("ImporteLineas") = linea("Importe")
+                    linea("ImporteLineasIva") = linea("ImpIva")
+                    linea("Importetotal") = linea("Importe") + linea("ImpIva")
                     linea("RazonSocial") = data.infoPrefactura.RazonSocialCli
                     linea("DireccionSocial") = data.infoPrefactura.DireccionSocial
                     linea("CodPostalSocial") = data.infoPrefactura.CodPostalSocial
