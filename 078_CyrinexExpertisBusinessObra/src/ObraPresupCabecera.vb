@@ -362,8 +362,7 @@ Partial Public Class ObraPresupCabecera
 
         Dim strFrom As String = "tbObraPresupCabecera LEFT OUTER JOIN" & _
                         " tbMaestroEmpresa ON tbObraPresupCabecera.IDEmpresa = tbMaestroEmpresa.IDEmpresa LEFT OUTER JOIN" & _
-                        " tbMaestroCliente ON tbObraPresupCabecera.IDCliente = tbMaestroCliente.IDCliente LEFT OUTER JOIN" & _
-                        " tbObraTrabajoPresup ON tbObraTrabajoPresup.IDPresup = tbObraPresupCabecera.IDPresup"
+                        " tbMaestroCliente ON tbObraPresupCabecera.IDCliente = tbMaestroCliente.IDCliente"
 
 
         strWhere &= " GROUP BY tbObraPresupCabecera.IDCliente, tbMaestroCliente.DescCliente," & _

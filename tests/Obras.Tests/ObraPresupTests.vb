@@ -142,6 +142,13 @@
         End Try
     End Sub
 
+    <Test()> Public Sub ElInformeAnualCuentaUnaVezElPresupuestoDeVariosTrabajos()
+        ' ObraPresupCabecera.ObtenerPresupuestosPorEjercicio on the seeded budget (2000 sold in February, two works).
+        Dim dt As DataTable = Tarea(Of String, DataTable)(AddressOf ObraPresupCabecera.ObtenerPresupuestosPorEjercicio, "tbObraPresupCabecera.IDPresup = " & IDPresup)
+        Assert.AreEqual(2000, CDbl(dt.Rows(0)("2")), 0.000001)
+        Assert.AreEqual(2000, CDbl(dt.Rows(0)("Saldo")), 0.000001)
+    End Sub
+
     <Test()> Public Sub LaBajaSeRestaDelImporteConGastosGeneralesYBeneficioIndustrial()
         Dim fila As New BusinessData
         fila("IDTipoIva") = Iva
