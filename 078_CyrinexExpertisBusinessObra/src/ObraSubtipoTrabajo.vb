@@ -136,8 +136,9 @@ Public Class ObraSubtipoTrabajo
 
     ''' <summary>
     ''' Returns True when the subtype's own Inversion flag is set, or when
-    ''' vBdgInversionObraFinca has any row whose FechaDesde to FechaHasta range contains the
-    ''' start date. An incomplete key or an unknown subtype gives False.
+    ''' vBdgInversionObraFinca has a row of the same type of work, work type and subtype whose
+    ''' FechaDesde to FechaHasta range contains the start date. An incomplete key or an unknown
+    ''' subtype gives False.
     ''' </summary>
     <Task()> Public Shared Function ObtenerTrabajoEsInversion(ByVal data As stObtenerTrabajoInversion, ByVal services As ServiceProvider) As Boolean
         'en esta funcion se comprobara si los datos pasados por parámetros es un tipo de trabajo
@@ -172,7 +173,10 @@ Public Class ObraSubtipoTrabajo
         ' day 10, and also one running from day 10 to day 20.
         oFil.Add("FechaDesde", FilterOperator.LessThanOrEqual, data.FechaInicioTrabajo)
         oFil.Add("FechaHasta", FilterOperator.GreaterThanOrEqual, data.FechaInicioTrabajo)
-        ' Any row of the view covering the start date makes the result True.
+        oFil.Add("IDTipoObra", FilterOperator.Equal, data.IDTipoObra)
+        oFil.Add("IDTipoTrabajo", FilterOperator.Equal, data.IDTipoTrabajo)
+        oFil.Add("IDSubtipoTrabajo", FilterOperator.Equal, data.IDSubtipoTrabajo)
+        ' Any row of the view for this subtype covering the start date makes the result True.
         dtDatos = New DataEngine().Filter("vBdgInversionObraFinca", oFil, Nothing, Nothing, False, False)
         If Not dtDatos Is Nothing AndAlso dtDatos.Rows.Count > 0 Then
             Return True

@@ -211,4 +211,18 @@
         End Try
     End Sub
 
+    <Test()> Public Sub UnSubtipoSinInversionNoLoEsPorLaInversionDeOtroSubtipo()
+        ' ObraSubtipoTrabajo.ObtenerTrabajoEsInversion, with an investment work of no subtype on a vineyard's project over the day.
+        Dim tipo As String = NuevoCodigo("T"), subtipo As String = NuevoCodigo("S"), idObra As Integer = NuevoID()
+        Fila(New ObraTipoTrabajo(), "IDTipoObra", "GEN", "IDTipoTrabajo", tipo, "DescTipoTrabajo", "Tipo " & tipo)
+        Fila(New ObraSubtipoTrabajo(), "IDTipoObra", "GEN", "IDTipoTrabajo", tipo, "IDSubtipoTrabajo", subtipo, "DescSubtipoTrabajo", "Subtipo " & subtipo, "Inversion", False)
+        Fila(New ObraCabecera(), "IDObra", idObra, "NObra", "T" & idObra, "DescObra", "Finca " & idObra, "IDCliente", Cliente, "IDTipoObra", "GEN", _
+             "TipoMnto", 0, "Estado", 0, "Nivel", 0, "IDFinca", Guid.NewGuid())
+        Fila(New ObraTrabajo(), "IDTrabajo", NuevoID(), "IDObra", idObra, "CodTrabajo", "INV", "DescTrabajo", "Plantación", "Nivel", 0, "Secuencia", 10, _
+             "TipoLinea", 0, "Estado", 0, "IDTipoObra", "GEN", "Inversion", True, "FechaInicio", #3/1/2031#, "FechaFin", #3/31/2031#)
+        Dim e As New ObraSubtipoTrabajo.stObtenerTrabajoInversion
+        e.IDTipoObra = "GEN" : e.IDTipoTrabajo = tipo : e.IDSubtipoTrabajo = subtipo : e.FechaInicioTrabajo = #3/10/2031#
+        Assert.IsFalse(Tarea(Of ObraSubtipoTrabajo.stObtenerTrabajoInversion, Boolean)(AddressOf ObraSubtipoTrabajo.ObtenerTrabajoEsInversion, e))
+    End Sub
+
 End Class

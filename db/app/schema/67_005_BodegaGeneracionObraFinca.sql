@@ -23,10 +23,11 @@ CREATE OR REPLACE VIEW "vFrmBdgCIGeneracionObraFinca" AS
 -- A copied work's planned quantity for its responsible (078 ObraCabecera.CopiarTrabajo sets it from QPrev).
 ALTER TABLE "tbObraTrabajo" ADD COLUMN IF NOT EXISTS "QPrevResponsable" double precision;
 
--- The investment works of the vineyards' projects with their dates (078 ObraSubtipoTrabajo.ObtenerTrabajoEsInversion:
--- a work copied into a project starting within one of them is an investment).
+-- The investment works of the vineyards' projects with their dates and types (078 ObraSubtipoTrabajo.ObtenerTrabajoEsInversion:
+-- a work of the same type and subtype copied into a project starting within one of them is an investment).
 CREATE OR REPLACE VIEW "vBdgInversionObraFinca" AS
-    SELECT t."IDTrabajo", t."IDObra", o."IDFinca", t."FechaInicio" AS "FechaDesde", t."FechaFin" AS "FechaHasta"
+    SELECT t."IDTrabajo", t."IDObra", o."IDFinca", t."FechaInicio" AS "FechaDesde", t."FechaFin" AS "FechaHasta",
+           t."IDTipoObra", t."IDTipoTrabajo", t."IDSubtipoTrabajo"
       FROM "tbObraTrabajo" t
       JOIN "tbObraCabecera" o ON o."IDObra" = t."IDObra"
      WHERE t."Inversion" AND o."IDFinca" IS NOT NULL;
