@@ -76,4 +76,20 @@
         StringAssert.Contains("ya tiene creada la ficha médica.", Mensaje(ex))
     End Sub
 
+
+    <Test()> Public Sub CopiarLaEvaluacionDeOtroOficioNoLaMezclaConLaQueTenia()
+        Dim origen As String = NuevoCodigo("O", 6), destino As String = NuevoCodigo("D", 6)
+        For Each oficio As String In {origen, destino}
+            Dim rev As Integer = NuevoID()
+            Insertar(New RHEvaluacionOficioRevision(), "IDEvaluacionRev", rev, "IDEmpresa", Empresa, "IDSeccion", Seccion, "IDOficio", oficio, "NumRev", 1)
+            Insertar(New RHEvaluacionOficioDetalle(), "IDEvaluacionDetalle", NuevoID(), "IDEvaluacionRev", rev, "Descripcion", "Riesgo de " & oficio)
+            Insertar(New RHSeccionOficio(), "IDEmpresa", Empresa, "IDSeccion", Seccion, "IDOficio", oficio, "IDEvalRevUltima", rev)
+        Next
+
+        Tarea(Of ProcesosEvaluacionRiesgos.dataCopiarRevision)(AddressOf ProcesosEvaluacionRiesgos.CopiarRevision, _
+            New ProcesosEvaluacionRiesgos.dataCopiarRevision(Empresa, Seccion, origen, Empresa, Seccion, destino, 2))
+        Dim ultima As Object = New RHSeccionOficio().GetItemRow(Empresa, Seccion, destino)("IDEvalRevUltima")
+        Dim riesgos As DataTable = New RHEvaluacionOficioDetalle().Filter(New NumberFilterItem("IDEvaluacionRev", ultima))
+        CollectionAssert.AreEqual({"Riesgo de " & origen}, riesgos.AsEnumerable().Select(Function(r) CStr(r("Descripcion"))).ToArray())
+    End Sub
 End Class

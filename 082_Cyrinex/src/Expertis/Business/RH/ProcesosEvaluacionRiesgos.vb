@@ -389,7 +389,9 @@ Public Class ProcesosEvaluacionRiesgos
         End If
 
         ' These rows keep their old ids. NuevoDetalle gives each one a new IDEvaluacionDetalle.
+        ' As with a template, they replace the target's previous risks instead of joining them.
         dtRevNueva.Detalle = New RHEvaluacionOficioDetalle().Filter(New NumberFilterItem("IDEvaluacionRev", IDEvpritaTecrigen))
+        dtRevNueva.OrigenRevision = dataAddRevisionEvaluacion.enumOrigenRevision.Plantilla
 
         Return dtRevNueva
     End Function
