@@ -120,14 +120,14 @@ Public Class SIIParametro
     ''' A null value falls back to "R1".
     ''' </summary>
     Public Function SIIFClaveRectificadaFR() As String
-        Dim dt As DataTable = SelOnPrimaryKey("SIIFERECTI")
+        Dim dt As DataTable = SelOnPrimaryKey("SIIFRRECTI")
         If dt.Rows.Count > 0 Then
             Return Nz(dt.Rows(0).Item("Valor"), "R1")
         End If
     End Function
 
     Public Function SIIFClaveRectificadaFE() As String
-        Dim dt As DataTable = SelOnPrimaryKey("SIIFRRECTI")
+        Dim dt As DataTable = SelOnPrimaryKey("SIIFERECTI")
         If dt.Rows.Count > 0 Then
             Return Nz(dt.Rows(0).Item("Valor"), "R1")
         End If

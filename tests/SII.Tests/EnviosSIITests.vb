@@ -194,6 +194,17 @@ Imports Cyrinex.Expertis.Application.ERP.SII
         Assert.IsNull(Registrado("P-ISP1"))
     End Sub
 
+    <Test()> Public Sub UnaFacturaRecibidaRectificativaTomaLaClaveDeLasRecibidas()
+        ' A received invoice that rectifies another is typed with the received invoices' rectifying key (SIIFRRECTI).
+        Parametro("SIIFRRECTI", "R4")
+        Try
+            Assert.AreEqual("R4", ExpertisApp.ExecuteTask(Of SIIGeneral.DataGetClaveTipoFactura, String)(AddressOf SIIGeneral.GetClaveTipoFactura,
+                New SIIGeneral.DataGetClaveTipoFactura(Cyrinex.Expertis.Business.BusinessEnum.Circuito.Compras, 55108, 0, 55107, False, False)))
+        Finally
+            Parametro("SIIFRRECTI", "R1")
+        End Try
+    End Sub
+
     <Test()> Public Sub LaOperacionIntracomunitariaSeRegistraYSeDaDeBaja()
         ' The goods a German supplier sent for repair (vSIIFIntra): its VAT number as issuer, the operation's kind
         ' and the goods; BajasOpIntracomunitarias (vSIIFIntraBajaSII) cancels it.
