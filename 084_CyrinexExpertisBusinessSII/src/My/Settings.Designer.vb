@@ -287,6 +287,16 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://sii.bizkaia.eus/SSII-FACT/ws/oi/SiiFactOIV1SOAP")>  _
+        Public ReadOnly Property Expertis_Business_SII_OpIntracomunitarias_bizkaia_siiService() As String
+            Get
+                Return CType(Me("Expertis_Business_SII_OpIntracomunitarias_bizkaia_siiService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://sii.bizkaia.eus/SSII-FACT/ws/pm/SiiFactCMV1SOAP")>  _
         Public ReadOnly Property Expertis_Business_SII_OpTrascendenciaTributaria_bizkaia_siiService() As String
             Get

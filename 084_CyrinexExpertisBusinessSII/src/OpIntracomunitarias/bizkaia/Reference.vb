@@ -58,7 +58,7 @@ Namespace OpIntracomunitarias.bizkaia
             MyBase.New
             ' This assignment goes through the shadowed Url setter. MyBase.Url is not yet local at
             ' this point, so the setter leaves credentials as they are.
-            Me.Url = Global.Cyrinex.Expertis.Business.SII.My.MySettings.Default.Expertis_Business_SII_OpTrascendenciaTributaria_bizkaia_siiService
+            Me.Url = Global.Cyrinex.Expertis.Business.SII.My.MySettings.Default.Expertis_Business_SII_OpIntracomunitarias_bizkaia_siiService
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false
