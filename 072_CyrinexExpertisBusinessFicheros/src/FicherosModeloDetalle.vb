@@ -163,11 +163,18 @@ Partial Public Class FicherosModeloDetalle
 
 
        ''' <summary>
-       ''' Returns False when an earlier row has registered the True flag, and marks the update
-       ''' context as done so the row is not treated as pending.
+       ''' Returns False for a row whose stored line an earlier row's renumbering has already
+       ''' rewritten (same model and page, number at or above the renumbered start), and marks
+       ''' the update context as done so the row is not treated as pending.
        ''' </summary>
        <Task()> Public Shared Function EsPrimero(ByVal data As DataRow, ByVal services As ServiceProvider) As Boolean
-           Dim bSkip As Boolean = services.GetService(Of Boolean)()
+           Dim bSkip As Boolean = False
+           Dim dtRenumeradas As DataTable = Nothing
+           If data.RowState <> DataRowState.Added AndAlso services.TryGetValue(dtRenumeradas) Then
+               For Each dr As DataRow In dtRenumeradas.Rows
+                   If dr("IDTipoFichero") = data("IDTipoFichero", DataRowVersion.Original) AndAlso dr("Pagina") = data("Pagina", DataRowVersion.Original) AndAlso dr("Numero") <= data("Numero", DataRowVersion.Original) Then bSkip = True
+               Next
+           End If
            If bSkip Then
                'Es un update batch, ya se han ejecutado las tareas
                services.GetService(Of Cyrinex.Expertis.Engine.BE.UpdateProcessContext)().Updated = True
@@ -181,16 +188,16 @@ Partial Public Class FicherosModeloDetalle
                If data.RowState = DataRowState.Added Then
                    Dim dt As DataTable = ProcessServer.ExecuteTask(Of DataReordenarSec, DataTable)(AddressOf ReordenarSecuencias, New DataReordenarSec(data("IDTipoFichero"), data("Pagina"), data("Longitud"), data("Numero"), -1, False), services)
                    BusinessHelper.UpdateTable(dt)
-                   ' Registering True makes EsPrimero skip the remaining update tasks for the
-                   ' other rows of the batch, because the whole page has already been renumbered
-                   ' and saved.
-                   services.RegisterService(True)
+                   ' The renumbered lines are kept so that EsPrimero skips the later rows of the
+                   ' batch that stood on them, because those lines have already been rewritten
+                   ' and saved; the batch's other rows are still saved.
+                   services.GetService(Of DataTable)().Merge(dt)
                ElseIf data.RowState = DataRowState.Modified AndAlso (data("Numero") <> data("Numero", DataRowVersion.Original) OrElse data("Longitud") <> data("Longitud", DataRowVersion.Original)) Then
                    ' A changed Longitud also triggers renumbering, because it shifts the Posicion
                    ' of every following line.
                    Dim dt As DataTable = ProcessServer.ExecuteTask(Of DataReordenarSec, DataTable)(AddressOf ReordenarSecuencias, New DataReordenarSec(data("IDTipoFichero"), data("Pagina"), data("Longitud"), data("Numero"), Nz(data("Numero", DataRowVersion.Original), -1), False), services)
                    BusinessHelper.UpdateTable(dt)
-                   services.RegisterService(True)
+                   services.GetService(Of DataTable)().Merge(dt)
                End If
            End If
 

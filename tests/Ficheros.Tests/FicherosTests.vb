@@ -141,6 +141,28 @@
         Assert.AreEqual("DEPOSITO", doc.DocumentElement.Name)
     End Sub
 
+    ' A layout saved at once (as 034 MntoFicheros saves its grid) with line 10 of page 1 lengthened,
+    ' which renumbers page 1, and the line of page 2 renamed: page 2's change is saved too.
+    <Test()> Public Sub LaRenumeracionDeUnaPaginaGuardaLosCambiosDeOtra()
+        Const Modelo As String = "RENUMPRUEBA"
+        Dim bo As New FicherosModeloDetalle
+        Try
+            For Each pagina As String In {"1", "2"}
+                Dim nuevo As DataTable = bo.AddNewForm()
+                nuevo.Rows(0)("IDTipoFichero") = Modelo : nuevo.Rows(0)("Pagina") = pagina : nuevo.Rows(0)("Numero") = 10
+                nuevo.Rows(0)("Posicion") = 1 : nuevo.Rows(0)("Longitud") = 5 : nuevo.Rows(0)("NombreCampo") = "Campo"
+                bo.Update(nuevo)
+            Next
+            Dim dt As DataTable = Detalle(Modelo)
+            dt.Rows(0)("Longitud") = 8
+            dt.Rows(1)("NombreCampo") = "Cambiado"
+            bo.Update(dt)
+            Assert.AreEqual(New String() {"Campo", "Cambiado"}, Detalle(Modelo).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("NombreCampo"))).ToArray())
+        Finally
+            ExpertisApp.ExecuteTask(Of String, Boolean)(AddressOf BorrarDetalle, Modelo)
+        End Try
+    End Sub
+
     ' What the Mercantile Registry's export (023 frmRegistroMercantil) reads before it runs: the
     ' parameters and, of the RM model, the rows that show a parameter ("{Column}").
     <Test()> Public Sub ElRegistroMercantilLeeSusParametrosYSuModelo()
