@@ -47,12 +47,11 @@ Public Class InmueblesCabecera
     ''' </summary>
     <Task()> Public Shared Sub ValidarDuplicados(ByVal data As DataRow, ByVal services As ServiceProvider)
 
-        ' Only an edited row whose identifier changed is checked, so added rows are not checked
-        ' for duplicates here. Under Option Compare Text, string identifiers that differ only in
-        ' letter case count as unchanged.
-        If data.RowState = DataRowState.Modified AndAlso data("IDInmueble") <> data("IDInmueble", DataRowVersion.Original) Then
-            ' The stored row still holds the original identifier, so any row found with the new
-            ' one belongs to another property.
+        ' A new row, or an edited row whose identifier changed, is checked. Under Option Compare
+        ' Text, string identifiers that differ only in letter case count as unchanged.
+        If data.RowState = DataRowState.Added OrElse (data.RowState = DataRowState.Modified AndAlso data("IDInmueble") <> data("IDInmueble", DataRowVersion.Original)) Then
+            ' A new row is not stored yet, and an edited one still holds the original identifier,
+            ' so any row found with the new one belongs to another property.
             Dim dt As DataTable = New InmueblesCabecera().Filter(New FilterItem("IDInmueble", FilterOperator.Equal, data("IDInmueble")), Nothing, Nothing)
             ' A missing table or no rows both mean the identifier is free.
             If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then

@@ -163,6 +163,14 @@
         End Try
     End Sub
 
+    ' A new building with the code of the seeded one (LOCAL1) is refused as a duplicate.
+    <Test()> Public Sub UnInmuebleNuevoConUnCodigoExistenteSeRechaza()
+        Dim bo As New InmueblesCabecera
+        Dim dt As DataTable = bo.AddNewForm()
+        dt.Rows(0)("IDInmueble") = "LOCAL1" : dt.Rows(0)("Situacion") = 3
+        StringAssert.Contains("ya existe", Assert.Catch(Sub() bo.Validate(dt)).Message)
+    End Sub
+
     ' What the Mercantile Registry's export (023 frmRegistroMercantil) reads before it runs: the
     ' parameters and, of the RM model, the rows that show a parameter ("{Column}").
     <Test()> Public Sub ElRegistroMercantilLeeSusParametrosYSuModelo()
