@@ -48,7 +48,7 @@ Public Class InformacionCorreoEnviadoActividad
                 Dim dtActividadesCorreo As DataTable
 
                 ' Comprobamos que no se haya enviado este mailing a esta dirección
-                dtActividadesCorreo = brEmpresaActividadCorreo.SelOnPrimaryKey(oActividad.IDActividad)
+                dtActividadesCorreo = brEmpresaActividadCorreo.Filter(New NumberFilterItem("IDActividad", oActividad.IDActividad))
 
                 If dtActividadesCorreo Is Nothing OrElse dtActividadesCorreo.Rows.Count = 0 Then
                     ' No se ha envidado hasta ahora esta relacion mailing direccion, podemos "hacer insert"

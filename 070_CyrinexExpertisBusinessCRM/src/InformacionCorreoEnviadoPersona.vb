@@ -41,7 +41,7 @@ Public Class InformacionCorreoEnviadoPersona
             For Each dato As dataPersona In data.IDPersona
                 ' A contact that already has a record gets it updated instead of receiving a
                 ' second row.
-                dtcampanya = oBo.SelOnPrimaryKey(dato.IDPersona)
+                dtcampanya = oBo.Filter(New NumberFilterItem("IDPersona", dato.IDPersona))
                 If dtcampanya Is Nothing OrElse dtcampanya.Rows.Count() = 0 Then
                     drResult = dtresult.NewRow
                     drResult("IDPersona") = dato.IDPersona

@@ -235,4 +235,19 @@
         Assert.AreEqual(mPaisNacional, fila("IDPais"))
     End Sub
 
+    <Test()> Public Sub UnCorreoEnviadoOtraVezAUnContactoActualizaSuRegistro()
+        Dim empresa As String = NuevaEmpresa()
+        Insertar(New EmpresaPersona(), "IDEmpresa", empresa, "Nombre", "Eva")
+        Dim persona As Integer = New EmpresaPersona().Filter(New StringFilterItem("IDEmpresa", empresa)).Rows(0)("IDPersona")
+        ' As the advanced companies query records the mails sent to the checked contacts (CIEmpresasAvanzadas).
+        For Each asunto As String In New String() {"Primero", "Segundo"}
+            Dim p As New InformacionCorreoEnviadoPersona.dataPersona With {.IDPersona = persona, .Email = "eva@ejemplo.es"}
+            ExpertisApp.ExecuteTask(Of InformacionCorreoEnviadoPersona.dataPersonaCorreo)(AddressOf InformacionCorreoEnviadoPersona.GuardarInformacionMailingsEnviados, _
+                New InformacionCorreoEnviadoPersona.dataPersonaCorreo(New InformacionCorreoEnviadoPersona.dataPersona() {p}, New EmailInfo With {.Asunto = asunto}))
+        Next
+        Dim dt As DataTable = New EmpresaActividadCorreo().Filter(New NumberFilterItem("IDPersona", persona))
+        Assert.AreEqual(1, dt.Rows.Count)
+        Assert.AreEqual("Segundo", dt.Rows(0)("Asunto"))
+    End Sub
+
 End Class
