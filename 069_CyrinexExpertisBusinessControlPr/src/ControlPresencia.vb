@@ -21,7 +21,7 @@ Partial Public Class ControlPresencia
     End Sub
 
     <Task()> Public Shared Sub AsignarIDControlPresencia(ByVal data As DataRow, ByVal services As ServiceProvider)
-        data("IDControlPresencia") = AdminData.GetAutoNumeric
+        If data.RowState = DataRowState.Added Then data("IDControlPresencia") = AdminData.GetAutoNumeric
     End Sub
 
 #Region " Validaciones "

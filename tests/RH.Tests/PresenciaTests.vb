@@ -149,6 +149,19 @@
         StringAssert.Contains("No se ha indicado el periodo que se desea recalcular.", Mensaje(ex))
     End Sub
 
+    <Test()> Public Sub UnFichajeCambiadoSeGuardaEnSuPropioRegistro()
+        Dim op As String = Trabajador()
+        Fichaje(op, #3/18/2024#.AddHours(8), False)
+        Dim id As Object = New Presencia().Filter(New StringFilterItem("IDOperario", op)).Rows(0)("IDControlPresencia")
+
+        Modificar(New Presencia(), id, "MotivoAusencia", "MED")
+
+        Dim dt As DataTable = New Presencia().Filter(New StringFilterItem("IDOperario", op))
+        Assert.AreEqual(1, dt.Rows.Count)
+        Assert.AreEqual(id, dt.Rows(0)("IDControlPresencia"), "the record keeps its key")
+        Assert.AreEqual("MED", dt.Rows(0)("MotivoAusencia"))
+    End Sub
+
     <Test()> Public Sub UnMotivoDeAusenciaQueNoExisteSeRechaza()
         Dim op As String = Trabajador()
         Dim ex As Exception = Assert.Catch(Of Exception)(Sub() Guardar(New Presencia(), "IDControlPresencia", NuevoID(), "IDOperario", op, _
