@@ -388,24 +388,23 @@ Partial Public Class XSDToXML
         For Each row As DataRow In dtRows.Rows
             strScript.AppendLine(Space(4) & "UPDATE " & data.Entidad.Table)
             strScript.AppendLine(Space(6) & "SET")
+            ' The comma goes before each scripted column but the first, so none follows the last one.
+            Dim separador As String = String.Empty
             For Each col As DataColumn In dtRows.Columns
                 'Filtro de columnas a tratar no incluidas. En este caso todas excepto los campos de auditoria y el campo IDModelo
                 If Not col.ColumnName = "IDModelo" And
                       Not col.ColumnName = "FechaCreacionAudi" And
                       Not col.ColumnName = "FechaModificacionAudi" And
                       Not col.ColumnName = "UsuarioAudi" Then
-                    strScript.Append(Space(10) & col.ColumnName)
+                    strScript.Append(separador & Space(10) & col.ColumnName)
                     strScript.Append(" = ")
                     'Obtenemos el valor formateado del campo
                     Dim datacol As New DataTratarColumna(col, row)
                     strScript.Append(ProcessServer.ExecuteTask(Of DataTratarColumna, String)(AddressOf TratarColumna, datacol, services))
-
-                    If col.Ordinal < dtRows.Columns.Count - 1 Then
-                        strScript.Append(",")
-                    End If
-                    strScript.AppendLine()
+                    separador = "," & Environment.NewLine
                 End If
             Next
+            strScript.AppendLine()
             ' Quotes in the identifier are doubled, as TratarColumna does for string values.
             strScript.AppendLine(Space(4) & "WHERE IDModelo = '" & Replace(data.IDModelo, "'", "''") & "'")
         Next
@@ -442,26 +441,24 @@ Partial Public Class XSDToXML
 
             strScript.Append("(")
 
+            ' The comma goes before each scripted column but the first, so none follows the last one.
+            Dim separador As String = String.Empty
             For Each col As DataColumn In dtRows.Columns
                 If dtRows.TableName.Equals("FicherosModeloDetalle") Then
                     'Filtro de columnas a tratar no incluidas. En este caso todas excepto las de auditoria
                     If Not col.ColumnName = "FechaCreacionAudi" And
                       Not col.ColumnName = "FechaModificacionAudi" And
                       Not col.ColumnName = "UsuarioAudi" Then
-                        strScript.Append(col.ColumnName)
-                        If col.Ordinal < dtRows.Columns.Count - 1 Then 'Si no es la última columna imprimimos coma
-                            strScript.Append(", ")
-                        End If
+                        strScript.Append(separador & col.ColumnName)
+                        separador = ", "
                     End If
                 Else
                     'Filtro de columnas a tratar no incluidas. En este caso todas excepto las de auditoria
                     If Not col.ColumnName = "FechaCreacionAudi" And
                       Not col.ColumnName = "FechaModificacionAudi" And
                       Not col.ColumnName = "UsuarioAudi" Then
-                        strScript.Append(col.ColumnName)
-                        If col.Ordinal < dtRows.Columns.Count - 1 Then 'Si no es la última columna imprimimos coma
-                            strScript.Append(", ")
-                        End If
+                        strScript.Append(separador & col.ColumnName)
+                        separador = ", "
                     End If
                 End If
             Next
@@ -475,6 +472,7 @@ Partial Public Class XSDToXML
                 strScript.Append("VALUES (")
             End If
 
+            separador = String.Empty
             For Each col As DataColumn In dtRows.Columns
                 'Filtro de columnas a tratar no incluidas. En este caso todas excepto las de auditoria
                 If Not col.ColumnName = "FechaCreacionAudi" And
@@ -482,11 +480,8 @@ Partial Public Class XSDToXML
                    Not col.ColumnName = "UsuarioAudi" Then
                     'Obtenemos el valor formateado del campo
                     Dim datacol As New DataTratarColumna(col, row)
-                    strScript.Append(ProcessServer.ExecuteTask(Of DataTratarColumna, String)(AddressOf TratarColumna, datacol, services))
-
-                    If col.Ordinal < dtRows.Columns.Count - 1 Then 'Si no es la última columna imprimimos coma
-                        strScript.Append(", ")
-                    End If
+                    strScript.Append(separador & ProcessServer.ExecuteTask(Of DataTratarColumna, String)(AddressOf TratarColumna, datacol, services))
+                    separador = ", "
                 End If
             Next
 
