@@ -82,13 +82,10 @@ Public Class PrcCrearOfertaProy
             End If
             services.RegisterService(New Business.General.ProcessInfo(data.IDContador))
         End If
-        ' Operator and management centre are registered only when given. Empty values are
-        ' skipped.
-        If Engine.Global.Length(data.IDOperario) > 0 Then
-            services.RegisterService(New Business.General.ProcessInfo(data.IDOperario))
-        End If
-        If Engine.Global.Length(data.IDCentroGestion) > 0 Then
-            services.RegisterService(New Business.General.ProcessInfo(data.IDCentroGestion))
+        ' Operator and management centre are registered only when given, in the process info
+        ' that also carries the counter, so the counter registered above is kept.
+        If Engine.Global.Length(data.IDOperario) > 0 OrElse Engine.Global.Length(data.IDCentroGestion) > 0 Then
+            services.RegisterService(New ProcessInfoSolicitud(data.IDContador, data.IDOperario, data.IDCentroGestion))
         End If
         ' Registered unconditionally, so Resultado always finds a log to return.
         services.RegisterService(New Business.General.LogProcess)

@@ -92,6 +92,15 @@
         Assert.AreEqual(id, generadas.Rows(0)("IDOferta"))
     End Sub
 
+    <Test()> Public Sub LasOfertasDeProyectoConOperarioYCentroConservanElContadorDado()
+        Dim services As New ServiceProvider
+        Dim data As New DataPrcCreacionOfertaCompraProy(New DataProy() {}, ContadorOferta, Operario, "CG1")
+
+        ProcessServer.ExecuteTask(Of DataPrcCreacionOfertaCompraProy)(AddressOf PrcCrearOfertaProy.DatosIniciales, data, services)
+
+        Assert.AreEqual(ContadorOferta, services.GetService(Of Cyrinex.Expertis.Business.General.ProcessInfo)().IDContador)
+    End Sub
+
     <Test()> Public Sub SinProveedorEnLaSolicitudLaOfertaSePideATodosLosProveedoresDelArticulo()
         Dim p1 As String = Proveedor(), p2 As String = Proveedor()
         Dim a As String = Articulo(UD, Alm)
