@@ -131,7 +131,7 @@ Public Class MntoPromocionCurso
         ' Every change was already written row by row through PromocionCabecera, so the grid's own
         ' save is cancelled and the grid is reloaded from the stored data.
         e.Cancel = True
-        Me.RecordsState = UI.RecordsState.DataModified
+        Me.RecordsState = UI.RecordsState.NewList
         Requery.InvokeOnClick()
 
     End Sub
