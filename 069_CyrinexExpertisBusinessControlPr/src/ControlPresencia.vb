@@ -39,7 +39,7 @@ Partial Public Class ControlPresencia
     End Sub
 
     <Task()> Public Shared Sub ValidarOperario(ByVal data As DataRow, ByVal services As ServiceProvider)
-        If (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso AreDifferents(data("IDOperario"), data("IDOperario"))) Then
+        If (data.RowState = DataRowState.Added OrElse data.RowState = DataRowState.Modified AndAlso AreDifferents(data("IDOperario"), data("IDOperario", DataRowVersion.Original))) Then
 
             Dim dt As DataTable
             dt = New Operario().SelOnPrimaryKey(data("IDOperario"))

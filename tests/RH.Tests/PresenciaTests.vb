@@ -162,6 +162,15 @@
         Assert.AreEqual("MED", dt.Rows(0)("MotivoAusencia"))
     End Sub
 
+    <Test()> Public Sub UnFichajeCambiadoAUnOperarioQueNoExisteSeRechaza()
+        Dim op As String = Trabajador()
+        Fichaje(op, #3/19/2024#.AddHours(8), True)
+        Dim id As Object = New Presencia().Filter(New StringFilterItem("IDOperario", op)).Rows(0)("IDControlPresencia")
+
+        Dim ex As Exception = Assert.Catch(Of Exception)(Sub() Modificar(New Presencia(), id, "IDOperario", "NOEXISTE"))
+        StringAssert.Contains("El Operario 'NOEXISTE' no existe en la base de datos.", Mensaje(ex))
+    End Sub
+
     <Test()> Public Sub UnMotivoDeAusenciaQueNoExisteSeRechaza()
         Dim op As String = Trabajador()
         Dim ex As Exception = Assert.Catch(Of Exception)(Sub() Guardar(New Presencia(), "IDControlPresencia", NuevoID(), "IDOperario", op, _
