@@ -144,10 +144,10 @@ Public Class ConsolidaDCManiobra
                 If Ceros > 0 Then
                     nCaracteres = New String("0"c, Ceros)
                     nCaracteres = Left(drO("IDPGC"), drO("MayorCuenta")) & nCaracteres
-                    ' Replace with start 1 and count -1 swaps every occurrence of the prefix
-                    ' text in the account, not only the leading one. For example, "43000012"
-                    ' with prefix "4300" becomes "57000012".
-                    dr("IDPGC") = Replace(dr("IDCContable"), Left(dr("IDCContable"), drO("MayorCuenta")), nCaracteres, 1, -1)
+                    ' Replace with start 1 and count 1 swaps only the first occurrence of the
+                    ' prefix text, which is the leading one. For example, "43000012" with
+                    ' prefix "4300" becomes "57000012".
+                    dr("IDPGC") = Replace(dr("IDCContable"), Left(dr("IDCContable"), drO("MayorCuenta")), nCaracteres, 1, 1)
                 End If
                 If Ceros < 0 Then
                     ' Here the group account is longer than the prefix. MayorCuenta - Ceros
@@ -155,12 +155,12 @@ Public Class ConsolidaDCManiobra
                     ' are swapped for the whole group account. For example, MayorCuenta 3 and
                     ' IDPGC "57000" turn "43000012" into "57000012".
                     nCaracteres = Left(drO("IDPGC"), drO("MayorCuenta") - Ceros)
-                    dr("IDPGC") = Replace(dr("IDCContable"), Left(dr("IDCContable"), drO("MayorCuenta") - Ceros), nCaracteres, 1, -1)
+                    dr("IDPGC") = Replace(dr("IDCContable"), Left(dr("IDCContable"), drO("MayorCuenta") - Ceros), nCaracteres, 1, 1)
                 End If
                 If Ceros = 0 Then
                     ' With equal lengths the prefix is replaced character for character.
                     nCaracteres = Left(drO("IDPGC"), drO("MayorCuenta"))
-                    dr("IDPGC") = Replace(dr("IDCContable"), Left(dr("IDCContable"), drO("MayorCuenta")), nCaracteres, 1, -1)
+                    dr("IDPGC") = Replace(dr("IDCContable"), Left(dr("IDCContable"), drO("MayorCuenta")), nCaracteres, 1, 1)
                 End If
                 ' Mapped accounts shorter than the destination year's DigitosAuxiliar are
                 ' right-padded with zeros, and longer ones are kept. For example, "5700" with

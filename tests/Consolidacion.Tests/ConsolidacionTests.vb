@@ -265,4 +265,23 @@
         End Try
     End Sub
 
+    ''' <summary>Only the account's leading prefix is translated, not the same digits further on.</summary>
+    <Test()> Public Sub ElPrefijoQueSeRepiteEnLaCuentaSoloSeTraduceAlPrincipio()
+        Dim b As New ConsolidaPGCPais
+        Dim reglas As DataTable = b.AddNewForm()
+        reglas.Rows(0)("IDPais") = "ES" : reglas.Rows(0)("IDCContablePais") = "43" : reglas.Rows(0)("IDPGC") = "57"
+        b.Update(reglas)
+        Try
+            Dim dt As DataTable = New ConsolidaDCManiobra().Filter(New NoRowsFilterItem)
+            Dim r As DataRow = dt.NewRow() : r("IDCContable") = "430000043" : dt.Rows.Add(r)
+            Dim datos As New DatosReemplaza
+            datos.dtEquivalencias = dt
+            datos.IDEjercicio = "CONS22"
+            ConsolidaDCManiobra.BuscarCuentaMayor(datos, New Cyrinex.Expertis.Engine.BE.BusinessProcesses.ServiceProvider)
+            Assert.AreEqual("570000043", dt.Rows(0)("IDPGC"))
+        Finally
+            b.Delete(b.Filter(New StringFilterItem("IDPais", "ES")))
+        End Try
+    End Sub
+
 End Class
