@@ -35,9 +35,8 @@ Public Class UserSettings
 		End Set
 	End Property
 
-	Private Shared Sub CreateSection()
+	Private Shared Sub CreateSection(ByVal objConfig As System.Configuration.Configuration)
 		Try
-			Dim objConfig As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 			If objConfig.Sections(SectionName) Is Nothing Then
 				Dim section As UserSettings = New UserSettings()
 				section.SectionInformation.AllowExeDefinition = ConfigurationAllowExeDefinition.MachineToLocalUser
@@ -108,8 +107,8 @@ Public Class UserSettings
 		Try
 			Dim section As UserSettings = CType(config.Sections(SectionName), UserSettings)
 			If section Is Nothing Then
-				CreateSection()
-				Return New UserSettings
+				CreateSection(config)
+				Return CType(config.Sections(SectionName), UserSettings)
 			End If
 			Return section
 		Catch ex As Exception
