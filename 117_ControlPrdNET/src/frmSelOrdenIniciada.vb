@@ -199,9 +199,9 @@ Public Class frmSelOrdenIniciada
     Private Sub txtNOrden_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNOrden.KeyUp
         Dim arg As New System.ComponentModel.CancelEventArgs
         ' Validating runs on every key, so the OK state follows the typed text. Enter only submits
-        ' when the text was not empty.
+        ' when the text was not empty and Validating left OK enabled (one matching order).
         txtNOrden_Validating(Me.txtNOrden, arg)
-        If e.KeyCode = Keys.Enter AndAlso Not arg.Cancel Then
+        If e.KeyCode = Keys.Enter AndAlso Not arg.Cancel AndAlso MyBase.btnOk.Enabled Then
             ' Pulsan el botón de ok
             btnOK_Click(Me.btnOk, Nothing)
         End If

@@ -157,6 +157,32 @@
         Assert.IsFalse(orden.btnOk.Enabled)
     End Sub
 
+    ' At the end of an operation an order number that matches no started order, typed and sent with
+    ' Enter, is not taken: the step stays and the started order stays chosen.
+    <Test()> Public Sub UnaOrdenNoIniciadaTecleadaConIntroNoSeAcepta()
+        Opcion("Inicio Operación")
+        Teclear(Sub() Pulsar(Campo(Of Control)(Paso(Of ControlPrdNET.frmSelOperario)(), "txtIdOperario")), "1170")
+        Pulsar(Paso(Of ControlPrdNET.frmSelOperario)().btnOk)
+        Dim centro As ControlPrdNET.frmSelCentro = Paso(Of ControlPrdNET.frmSelCentro)()
+        centro.txtIdCentro.Text = "C117PRE"
+        Pulsar(centro.btnOk)
+        Pulsar(Paso(Of ControlPrdNET.frmSelOrden)().btnOk)
+        Pulsar(Paso(Of ControlPrdNET.frmSelFecha)().btnOk)
+        Pulsar(Paso(Of ControlPrdNET.frmSelHora)().btnOk)
+
+        Opcion("Fin Operación")
+        Dim iniciada As ControlPrdNET.frmSelOrdenIniciada = Paso(Of ControlPrdNET.frmSelOrdenIniciada)()
+        Dim numero As Control = Campo(Of Control)(iniciada, "txtNOrden")
+        numero.Text = "1170999"
+        Try
+            GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(numero, New Object() {New KeyEventArgs(Keys.Enter)})
+        Catch ex As Reflection.TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+        End Try
+        Assert.AreSame(iniciada, Paso(Of ControlPrdNET.frmSelOrdenIniciada)())
+        Assert.AreEqual(IDOF, CInt(mForm.dtOFControl.Rows(0)("IDOrden")))
+    End Sub
+
     ' An incident tapped again is deselected: the quantity goes without it.
     <Test()> Public Sub UnaIncidenciaDesmarcadaNoSeGuarda()
         Opcion("Inicio Operación")
