@@ -827,11 +827,11 @@ Partial Public Class FrmOptions
 
         If CheckOpenFrmPreview() Then Exit Sub
 
-        If Length(TxtImgSrcNoCitas.Text) > 0 Then
+        If Length(TxtImgSrcCont.Text) > 0 Then
             FrmPreviewImage = New FrmPreviewImage
             FrmPreviewImage.TipoImagen = False
-            FrmPreviewImage.Imagen = TxtImgSrcNoCitas.Text
-            FrmPreviewImage.ModoImagen = CmbImageModeNoCitas.Value
+            FrmPreviewImage.Imagen = TxtImgSrcCont.Text
+            FrmPreviewImage.ModoImagen = CmbImgModeCont.Value
             FrmPreviewImage.ShowDialog()
             FrmPreviewImage.Dispose()
         End If
@@ -846,11 +846,11 @@ Partial Public Class FrmOptions
 
         If CheckOpenFrmPreview() Then Exit Sub
 
-        If Length(TxtImgSrcCont.Text) > 0 Then
+        If Length(TxtImgSrcNoCitas.Text) > 0 Then
             FrmPreviewImage = New FrmPreviewImage
             FrmPreviewImage.TipoImagen = False
-            FrmPreviewImage.Imagen = TxtImgSrcCont.Text
-            FrmPreviewImage.ModoImagen = CmbImgModeCont.Value
+            FrmPreviewImage.Imagen = TxtImgSrcNoCitas.Text
+            FrmPreviewImage.ModoImagen = CmbImageModeNoCitas.Value
             FrmPreviewImage.ShowDialog()
             FrmPreviewImage.Dispose()
         End If

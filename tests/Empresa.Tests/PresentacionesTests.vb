@@ -76,6 +76,37 @@
         Assert.AreEqual(2, pasos)
     End Sub
 
+    ' The content image's preview button (the options of a Task action, opened as CtrlAction.ConfigCita
+    ' opens them) shows the content image in its own mode, not the no-meetings one.
+    <Test()> Public Sub LaVistaPreviaDeLaImagenDeContenidoMuestraEsaImagen()
+        Dim citas As Cyrinex.Expertis.Tools.PresentationTasks.StActions = Accion(4, Nothing, 30)
+        citas.ImgSrcCont = IO.Path.Combine(mCarpeta, "contenido.bmp")
+        citas.ImgSrcContMode = ImageLayout.Stretch
+        citas.ImgNoTask = IO.Path.Combine(mCarpeta, "sincitas.bmp")
+        citas.ImgNoTaskMode = ImageLayout.Tile
+        Using contenido As New System.Drawing.Bitmap(3, 3), sinCitas As New System.Drawing.Bitmap(5, 5)
+            contenido.Save(citas.ImgSrcCont, System.Drawing.Imaging.ImageFormat.Bmp)
+            sinCitas.Save(citas.ImgNoTask, System.Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        Dim ancho As Integer = -1
+        Dim modo As ImageLayout = ImageLayout.None
+        Using form As New Cyrinex.Expertis.Tools.PresentationTasks.FrmOptions()
+            form.Options = citas
+            form.Show()
+            Ayudas.Control(Of Janus.Windows.UI.Tab.UITab)(form, "TbcOptions").SelectedTab = Ayudas.Control(Of Janus.Windows.UI.Tab.UITabPage)(form, "UITbPageCita")
+            Ayudas.Responder(Sub() Ayudas.Control(Of Cyrinex.Expertis.Engine.UI.Button)(form, "BtnImgContPreview").PerformClick(), Function(t As String) DialogResult.Cancel,
+                             Sub(dialogo As Form)
+                                 Dim panel As System.Windows.Forms.Panel = Ayudas.Control(Of System.Windows.Forms.Panel)(dialogo, "PnlImage")
+                                 ancho = panel.BackgroundImage.Width
+                                 modo = panel.BackgroundImageLayout
+                                 dialogo.Close()
+                             End Sub)
+        End Using
+
+        Assert.AreEqual(3, ancho)
+        Assert.AreEqual(ImageLayout.Stretch, modo)
+    End Sub
+
     ' A font asked for bold and italic is both.
     <Test()> Public Sub UnaFuenteNegritaYCursivaLlevaAmbosEstilos()
         Using fuente As System.Drawing.Font = Cyrinex.Expertis.Tools.PresentationTasks.General.GetFont(True, True, False, False, "Verdana", 12)
