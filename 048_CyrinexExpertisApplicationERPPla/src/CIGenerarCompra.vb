@@ -699,13 +699,14 @@ Public Class CIGenerarCompra
     End Sub
 
     ''' <summary>
-    ''' Copies the checked rows into the table expected by the request process. It stops at the
-    ''' first row whose Cantidad is not above zero and returns CantidadVaciaOnegativa, keeping the
-    ''' rows already added. Rows without a delivery date are left out and deleted from the checked
-    ''' table. A missing FechaTopeResp only sets a flag, and the row is still added.
+    ''' Copies the checked rows into the table expected by the request process. Rows whose Cantidad
+    ''' is not above zero are left out, and then CantidadVaciaOnegativa is returned. Rows without a
+    ''' delivery date are left out and deleted from the checked table. A missing FechaTopeResp only
+    ''' sets a flag, and the row is still added.
     ''' </summary>
     Private Function LeerGridSolicitud(ByRef Dt As DataTable) As Integer
         Dim Ldr, Ldr2 As DataRow
+        Dim BlnCantidadVacia As Boolean
         Dim Grd As Engine.UI.Grid = Me.Grid
 
         BlnFechaTopeRespVacia = False
@@ -759,11 +760,12 @@ Public Class CIGenerarCompra
                         Ldr.Delete()
                     End If
                 Else
-                    Return LeerGridMensajes.CantidadVaciaOnegativa
+                    BlnCantidadVacia = True
                 End If
             Next
 
             Grd = Nothing
+            If BlnCantidadVacia Then Return LeerGridMensajes.CantidadVaciaOnegativa
             ' Any missing date makes the result Otros even though rows were collected, so the
             ' caller decides whether to go on.
             If BlnFechaTopeRespVacia OrElse BlnFechaEntVacia Then Return LeerGridMensajes.Otros

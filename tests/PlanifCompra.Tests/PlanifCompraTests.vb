@@ -147,6 +147,58 @@
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two needs checked in the generator, the first with its quantity set to 0: answered Yes to
+    ''' "no seran incluidos", the request is made from the second one all the same.
+    ''' </summary>
+    <Test()> Public Sub CIGenerarCompraSolicitaLasLineasQueSiguenAUnaDeCantidadCero()
+        Dim f As New Filter
+        f.Add(New GuidFilterItem("IDUsuario", Cyrinex.Expertis.Engine.UI.ExpertisApp.Token.UserID))
+        f.Add(New StringFilterItem("IDArticulo", "P048-ART"))
+        Dim nec As New Cyrinex.Expertis.Business.Planificacion.NecesidadesCompra
+        Dim seed As DataRow = nec.Filter(f).Rows(0)
+        Dim dt As DataTable = nec.AddNew()
+        Dim n As DataRow = dt.NewRow()
+        For Each c As DataColumn In seed.Table.Columns
+            If c.ColumnName <> "IDNecesidad" AndAlso dt.Columns.Contains(c.ColumnName) Then n(c.ColumnName) = seed(c)
+        Next
+        n("NDocumento") = "PV-P048B"
+        n("Necesidad") = 15
+        dt.Rows.Add(n)
+        nec.Update(dt)
+        Dim lineas As New StringFilterItem("IDArticulo", "P048-ART")
+        Dim antes As List(Of Object) = (From r As DataRow In New DataEngine().Filter("tbSolicitudCompraLinea", lineas).Rows Select r("IDLineaSolicitud")).ToList()
+        Dim form As Cyrinex.Expertis.Engine.UI.CIMntoBase = DirectCast(Pantallas.Abrir("PLANIFCOMP"), Cyrinex.Expertis.Engine.UI.CIMntoBase)
+        Try
+            Pantallas.SinMensajes(Sub() form.Execute())
+            Dim grid As Cyrinex.Expertis.Engine.UI.Grid = Control(Of Cyrinex.Expertis.Engine.UI.Grid)(form, "GridSinAgrupar")
+            grid.CheckRecord(Pantallas.Fila(grid, "NDocumento", "PV-P048"))
+            grid.CheckRecord(Pantallas.Fila(grid, "NDocumento", "PV-P048B"))
+            Accion(form, "Generar Compras")
+            Dim gen As Cyrinex.Expertis.Engine.UI.CIMnto = Generador()
+            Dim segunda As Double = CDbl(gen.Grid.GetRow(1).Cells("Cantidad").Value)
+            gen.Grid.GetRow(0).Cells("Cantidad").Value = 0
+            For i As Integer = 0 To 1
+                gen.Grid.GetRow(i).Cells("FechaTopeResp").Value = Date.Today.AddDays(30)
+                gen.Grid.CheckRecord(i)
+            Next
+            Dim textos As List(Of String) = Pantallas.Accion(gen, "Generar Solicitudes Compra", _
+                Function(dlg As System.Windows.Forms.Form, texto As String)
+                    If dlg.GetType().Name = "FrmGeneraSolicitudCompra" Then
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(dlg, "AdvOperario").Text = "S057OP"
+                        Pantallas.Control(Of Cyrinex.Expertis.Engine.UI.AdvSearch)(dlg, "AdvCentroGestion").Text = "CG01"
+                    End If
+                    Return If(texto.Contains("mayor de cero"), System.Windows.Forms.DialogResult.Yes, System.Windows.Forms.DialogResult.OK)
+                End Function)
+            Dim nuevas As DataRow() = New DataEngine().Filter("tbSolicitudCompraLinea", lineas).Select().Where(Function(r) Not antes.Contains(r("IDLineaSolicitud"))).ToArray()
+            Assert.AreEqual(1, nuevas.Length, String.Join(" | ", textos))
+            Assert.AreEqual(segunda, CDbl(nuevas(0)("QSolicitada")), "the line after the one of quantity 0")
+        Finally
+            ShellSession.CloseForms()
+            PlanDelArticulo()
+        End Try
+    End Sub
+
     <Test()> Public Sub CIPuntoPedidoPideElLoteMinimoDelProveedorDeLoQueFalta()
         Dim antes As List(Of Integer) = PedidosDe("P048PROV")
         Dim form As Cyrinex.Expertis.Engine.UI.CIMnto = DirectCast(Pantallas.Abrir("PLAPUNTOP"), Cyrinex.Expertis.Engine.UI.CIMnto)
