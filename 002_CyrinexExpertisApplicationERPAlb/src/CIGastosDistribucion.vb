@@ -218,9 +218,9 @@ Public Class CIGastosDistribucion
         e.Filter.Add("FechaAlbaran", FilterOperator.LessThanOrEqual, cbxFechaHasta.Value, FilterType.Date)
         e.Filter.Add("IDClienteDistribuidor", FilterOperator.Equal, advIdCliente.Value, FilterType.String)
 
-        ' With Sí, only rows without a credit note are listed. With No, no condition is added,
-        ' so credited and pending rows both appear.
-        If CmbAbonoPdte.Value <> enumBoolean.No Then
+        ' With Sí, only rows without a credit note are listed. With No, only credited rows.
+        ' With Indiferente or an empty box, no condition is added, so both appear.
+        If Nz(CmbAbonoPdte.Value, enumBoolean.NoInicializado) <> enumBoolean.NoInicializado Then
             e.Filter.Add(New IsNullFilterItem("IDAlbaranAbono", (CmbAbonoPdte.Value = enumBoolean.Sí)))
         End If
 

@@ -113,6 +113,20 @@
         Assert.AreEqual(-36.3, CDbl(abono("ImpTotal")), 0.0001)
     End Sub
 
+    ' With "abono pendiente" No, the distribution expenses list the credited deliveries (AV-V002-3) alone.
+    <Test()> Public Sub GastosDistribucionSinAbonoPendienteMuestraSoloLasEntregasAbonadas()
+        Sql("UPDATE tbAlbaranVentaCabecera SET IDAlbaranAbono = NULL WHERE IDAlbaran = 20692")
+        Try
+            Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIGASTDIST"), CIMnto)
+            Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbAbonoPdte").Value = enumBoolean.No
+            Pantallas.SinMensajes(Sub() form.Execute())
+            CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDAlbaranEntrega"), "20691")
+            CollectionAssert.DoesNotContain(Pantallas.Columna(form.Grid, "IDAlbaranEntrega"), "20692")
+        Finally
+            Sql("UPDATE tbAlbaranVentaCabecera SET IDAlbaranAbono = 20694 WHERE IDAlbaran = 20692")
+        End Try
+    End Sub
+
     <Test()> Public Sub UnAlbaranSinDistribuidorNoSeAbona()
         Dim ex As Exception = Assert.Catch(Of Exception)(Sub() Call New DataEngine().RunProcess(GetType(PrcAlbaranarEntregasDistrib), New DataPrcCrearAlbaranVentaAbono(CObj(IDAlbaran))))
         StringAssert.Contains("distribuidor", ex.Message)
