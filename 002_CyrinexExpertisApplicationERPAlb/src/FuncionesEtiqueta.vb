@@ -505,8 +505,8 @@ Public Module FuncionesEtiqueta
 
     ''' <summary>
     ''' Row 0 is a header with an empty IDArticulo and Lote and a total of 0. Each later row holds
-    ''' the running total of NumEtiqueta over the lines sorted by IDArticulo and then Lote. Example:
-    ''' NumEtiqueta 2 and 3 give Bultos 2 and 5.
+    ''' the total of NumEtiqueta of the lines of one IDArticulo and Lote. Example: two lines of one
+    ''' article and lot with NumEtiqueta 2 and 3 give one row with Bultos 5.
     ''' </summary>
     Private Function AgruparBultos(ByVal DtLineas As DataTable) As DataTable
         Dim DtAgrupado As DataTable
@@ -533,13 +533,16 @@ Public Module FuncionesEtiqueta
             DtAgrupado.Rows.Add(DRCabacera)
             IntIDLinea = DtLineas.Rows(0)("IDLineaAlbaran")
             For Each DRLinea In DtLineas.Select("", "IDArticulo,Lote")
-                DRCabacera = DtAgrupado.NewRow
-                DRCabacera("IDArticulo") = DRLinea("IDArticulo")
-                DRCabacera("Lote") = DRLinea("Lote") & String.Empty
+                If DRLinea("IDArticulo") <> IDArticulo OrElse DRLinea("Lote") & String.Empty <> Lote Then
+                    IDArticulo = DRLinea("IDArticulo") : Lote = DRLinea("Lote") & String.Empty : Bultos = 0
+                    DRCabacera = DtAgrupado.NewRow
+                    DRCabacera("IDArticulo") = DRLinea("IDArticulo")
+                    DRCabacera("Lote") = DRLinea("Lote") & String.Empty
+                    DtAgrupado.Rows.Add(DRCabacera)
+                End If
                 Bultos += DRLinea("NumEtiqueta")
                 DRCabacera("Bultos") = Bultos
                 DRCabacera("ContadorBultos") = Bultos
-                DtAgrupado.Rows.Add(DRCabacera)
             Next
         End If
         Return DtAgrupado

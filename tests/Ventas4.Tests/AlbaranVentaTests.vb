@@ -324,4 +324,10 @@
         CollectionAssert.DoesNotContain((From r As DataRow In etiquetas.Rows Select CInt(r("Bultos"))).ToList(), 0)
     End Sub
 
+    ' The boxes of 10 and of 5 of AV-E099 are one article and lot: each of its three labels counts 3 packages.
+    <Test()> Public Sub LasEtiquetasDeCajaDeUnArticuloYLoteCuentanTodosSusBultos()
+        Dim etiquetas As DataTable = Cyrinex.Expertis.Application.ERP.AlbaranVenta.FuncionesEtiqueta.DataTableEtiCaja(0, 990991)
+        CollectionAssert.AreEqual({3, 3, 3}, (From r As DataRow In etiquetas.Rows Select CInt(r("Bultos"))).ToList())
+    End Sub
+
 End Class
