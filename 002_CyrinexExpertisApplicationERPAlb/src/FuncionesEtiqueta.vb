@@ -112,6 +112,7 @@ Public Module FuncionesEtiqueta
         Dim IntNumEtiqueta As Integer
         Dim DtEtiqueta As DataTable
         Dim DtBultoAgrupado As DataTable
+        Dim arrDRAgrupacion() As DataRow
         Dim RowEtiAux As DataRow
         Dim IntContador As Integer
         Dim DRCabaCaja As DataRow
@@ -145,7 +146,7 @@ Public Module FuncionesEtiqueta
                 'Si el listado de etiquetas se ha de generar agrupando las Cajas Necesitaremos averiguar cual es la caja inicial para saber que contador poner, en caso de no contener agrupación habra que partir el numero de Cajas
                 For Each DRow As DataRow In DtBultoCaja.Select
                     If BlnListadoIDAgrupado Then
-                        Dim arrDRAgrupacion() As DataRow = DtBultoAgrupado.Select("IDArticulo = '" & DRow("IDArticulo") & "' AND Lote = '" & DRow("Lote") & "'")
+                        arrDRAgrupacion = DtBultoAgrupado.Select("IDArticulo = '" & DRow("IDArticulo") & "' AND Lote = '" & DRow("Lote") & "'")
                         If arrDRAgrupacion.Length > 0 Then
                             ' Entra solo cuando la primera llamada sea nueva para algun articulo o lote del contador
                             IntBultos = arrDRAgrupacion(0)("Bultos")
@@ -236,7 +237,7 @@ Public Module FuncionesEtiqueta
                             IntBulto = IntBulto - 1
                             RowEtiAux("Bultos") = IntBultos
                             RowEtiAux("Vacio") = 0
-                            If BlnListadoIDAgrupado AndAlso DtBultoAgrupado.Rows.Count > 0 Then DtBultoAgrupado.Rows(0)("ContadorBultos") = IntBulto
+                            If BlnListadoIDAgrupado AndAlso arrDRAgrupacion.Length > 0 Then arrDRAgrupacion(0)("ContadorBultos") = IntBulto
 
 
                             ' Company data is taken from the first company row. Without one, the

@@ -330,4 +330,10 @@
         CollectionAssert.AreEqual({3, 3, 3}, (From r As DataRow In etiquetas.Rows Select CInt(r("Bultos"))).ToList())
     End Sub
 
+    ' The package numbers of AV-E099's labels go on from one box size to the next: 3, 2 and 1, none twice.
+    <Test()> Public Sub LasEtiquetasDeCajaNumeranLosBultosDeSuArticuloYLoteSinRepetir()
+        Dim etiquetas As DataTable = Cyrinex.Expertis.Application.ERP.AlbaranVenta.FuncionesEtiqueta.DataTableEtiCaja(0, 990991)
+        CollectionAssert.AreEquivalent({3, 2, 1}, (From r As DataRow In etiquetas.Rows Select CInt(r("Bulto"))).ToList())
+    End Sub
+
 End Class
