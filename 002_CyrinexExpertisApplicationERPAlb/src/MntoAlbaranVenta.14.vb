@@ -312,8 +312,9 @@ Partial Public Class MntoAlbaranVenta
 
     Private Sub cmbDetalles_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDetalles.ValueChanged
         ' Each detail field is taken from the selected combo row. Null values become empty
-        ' text.
+        ' text. With no row selected, the fields keep the note's own values.
         Dim row As DataRowView = CType(cmbDetalles.SelectedItem, DataRowView)
+        If row Is Nothing Then Return
         Me.txtConductor.Text = CStr(Nz(row("Conductor"), String.Empty))
         Me.txtDniConductor.Text = CStr(Nz(row("DNIConductor"), String.Empty))
         Me.txtMatricula.Text = CStr(Nz(row("Matricula"), String.Empty))

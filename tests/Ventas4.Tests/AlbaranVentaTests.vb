@@ -38,6 +38,21 @@
         Assert.AreEqual("SU-V002", New AlbaranVentaCabecera().SelOnPrimaryKey(IDAlbaran).Rows(0)("SuAlbaran"))
     End Sub
 
+    ' The shipping detail picked on the note (its way of shipping PRO's driver) stays in its boxes when the detail list is cleared.
+    <Test()> Public Sub AlVaciarElDetalleDeEnvioElAlbaranConservaSuConductor()
+        Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = 'PRO' WHERE IDAlbaran = " & IDAlbaran)
+        Try
+            Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
+            Pantallas.SinMensajes(Sub() form.NavigateToPrimaryKey(New Object() {IDAlbaran}))
+            Dim detalles As Cyrinex.Expertis.Engine.UI.ComboBox = Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "cmbDetalles")
+            detalles.SelectedIndex = 0
+            detalles.Value = Nothing
+            Assert.AreEqual("Conductor de la casa", Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.TextBox)(form, "txtConductor").Text)
+        Finally
+            Sql("UPDATE tbAlbaranVentaCabecera SET IDFormaEnvio = NULL WHERE IDAlbaran = " & IDAlbaran)
+        End Try
+    End Sub
+
     <Test()> Public Sub UnAlbaranNuevoTomaSuNumeroDelContadorYSuLineaSuImporteYSaleDelStock()
         Dim form As SimpleMnto = DirectCast(Pantallas.Abrir("MALB"), SimpleMnto)
         Pantallas.SinMensajes(Sub() form.GetType().GetMethod("AddNewRecord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, Nothing))
