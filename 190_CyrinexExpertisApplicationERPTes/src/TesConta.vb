@@ -213,6 +213,7 @@ Public Class TesConta
     Private Sub TesConta_QueryExecuting(ByVal sender As Object, ByRef e As Cyrinex.Expertis.Engine.UI.QueryExecutingEventArgs) Handles Me.QueryExecuting
         If Length(FwIEjercicio.Text) = 0 Then
             ExpertisApp.GenerateMessage("Para poder filtrar debe introducir un Ejercicio Contable.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            e.Cancel = True
             Exit Sub
         End If
         objFilter = ConstruirFiltroConsulta()

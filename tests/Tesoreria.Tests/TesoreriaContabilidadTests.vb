@@ -45,6 +45,13 @@
         Assert.AreEqual(350.0, CDbl(fila("SaldoCartera")), 0.001)
     End Sub
 
+    <Test()> Public Sub TesContaSinEjercicioNoListaNada()
+        ' Opened before a year is given, it asks for the year and runs no query.
+        Dim form As CIMnto = Nothing
+        Ayudas.Responder(Sub() form = DirectCast(ShellSession.OpenProgram("CONSALDOC"), CIMnto), DialogResult.OK)
+        Assert.AreEqual(0, form.Grid.RowCount)
+    End Sub
+
     <Test()> Public Sub TesContaMuestraElSaldoContableComoDebeMenosHaber()
         ' This year's ledger of the supplier's account: 100 on its debit, 450 on its credit; the
         ' balance is debit minus credit (-350), shown with the supplier's sign, and meets the portfolio.
