@@ -128,17 +128,19 @@
         Assert.AreEqual(-36.3, CDbl(abono("ImpTotal")), 0.0001)
     End Sub
 
-    ' With "abono pendiente" No, the distribution expenses list the credited deliveries (AV-V002-3) alone.
+    ' With "abono pendiente" No, the distribution expenses list the credited deliveries (AV-V002-3) alone,
+    ' and not a pending one (AV-V002-5, added here and removed after).
     <Test()> Public Sub GastosDistribucionSinAbonoPendienteMuestraSoloLasEntregasAbonadas()
-        Sql("UPDATE tbAlbaranVentaCabecera SET IDAlbaranAbono = NULL WHERE IDAlbaran = 20692")
+        Sql("INSERT INTO tbAlbaranVentaCabecera (IDAlbaran, NAlbaran, IDContador, FechaAlbaran, IDCliente, IDMoneda, CambioA, CambioB, Estado, IDClienteDistribuidor, BaseImponible, ImpIVA, ImpTotal) " &
+            "VALUES (20699, 'AV-V002-5', 'AV002', '2026-06-19', 'V002CLI', 'EUR', 1, 1, 0, 'V002DIS', 20, 4.2, 24.2)")
         Try
             Dim form As CIMnto = DirectCast(Pantallas.Abrir("CIGASTDIST"), CIMnto)
             Pantallas.Campo(Of Cyrinex.Expertis.Engine.UI.ComboBox)(form, "CmbAbonoPdte").Value = enumBoolean.No
             Pantallas.SinMensajes(Sub() form.Execute())
             CollectionAssert.Contains(Pantallas.Columna(form.Grid, "IDAlbaranEntrega"), "20691")
-            CollectionAssert.DoesNotContain(Pantallas.Columna(form.Grid, "IDAlbaranEntrega"), "20692")
+            CollectionAssert.DoesNotContain(Pantallas.Columna(form.Grid, "IDAlbaranEntrega"), "20699")
         Finally
-            Sql("UPDATE tbAlbaranVentaCabecera SET IDAlbaranAbono = 20694 WHERE IDAlbaran = 20692")
+            Sql("DELETE FROM tbAlbaranVentaCabecera WHERE IDAlbaran = 20699")
         End Try
     End Sub
 
