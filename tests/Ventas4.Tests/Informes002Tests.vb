@@ -114,7 +114,7 @@
         Ayudas.Valor(form, "CmbAbonoPdte", 0)
         Ayudas.SinMensajes(Sub() form.Execute())
         Assert.IsEmpty(Ayudas.Imprimir(form, "COMISDIS"))
-        Assert.AreEqual("({COMISDIS.IDFacturaAbono} in [ 20695, 20696])", Ayudas.Documento().RecordSelectionFormula)
+        Assert.That(Ayudas.Documento().RecordSelectionFormula, [Is].EqualTo("({COMISDIS.IDFacturaAbono} in [ 20695, 20696])").Or.EqualTo("({COMISDIS.IDFacturaAbono} in [ 20696, 20695])"))
         Dim print As Janus.Windows.UI.CommandBars.UICommand = DirectCast(form.GetType().GetProperty("Print", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(form, Nothing), Janus.Windows.UI.CommandBars.UICommand)
         Dim cmd As Janus.Windows.UI.CommandBars.UICommand = print.Commands.Cast(Of Janus.Windows.UI.CommandBars.UICommand)().First(Function(c) TypeOf c.Tag Is ReportInfo AndAlso DirectCast(c.Tag, ReportInfo).Alias = "CARTADIS")
         Assert.IsEmpty(Ayudas.Responder(Sub() cmd.PerformClick(), Function(t) DialogResult.OK,
@@ -125,7 +125,7 @@
                                             Ayudas.Control(Of System.Windows.Forms.Button)(f, "cmdAceptar").PerformClick()
                                         End Sub))
         Dim doc As Object = Ayudas.Documento()
-        Assert.AreEqual("({CARTADIS.IDFacturaAbono} in [ 20695, 20696])", doc.RecordSelectionFormula)
+        Assert.That(doc.RecordSelectionFormula, [Is].EqualTo("({CARTADIS.IDFacturaAbono} in [ 20695, 20696])").Or.EqualTo("({CARTADIS.IDFacturaAbono} in [ 20696, 20695])"))
         StringAssert.Contains(CStr(#6/1/2026#), doc.DataDefinition.FormulaFields("FechaDesde").Text)
     End Sub
 
